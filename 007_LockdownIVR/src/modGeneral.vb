@@ -1,0 +1,47 @@
+Module modGeneral
+
+	Function LogEntry(ByVal Message As String, ByVal lineData As CTI32Engine.ChannelData)
+		Try
+            lineData.log.writeWithStatus(lineData.port, Message, lineData.port)
+		Catch ex As CTI32NetLib.HangupException
+			Throw
+		Catch ex As Exception
+			EventLogEntry("Error writing to CTI32 engine log: " & ex.Message & vbCrLf & _
+						  "Failed message was: " & Message & " on port " & lineData.port, EventLogEntryType.Error)
+		End Try
+	End Function
+
+	Sub EventLogEntry(ByVal Message As String, ByVal Type As EventLogEntryType)
+		Try
+			Dim source As String = "LockdownIVR"
+			If Not EventLog.SourceExists(source) Then
+				EventLog.CreateEventSource(source, "Application")
+			End If
+			EventLog.WriteEntry(source, Message, Type)
+
+		Catch ex As CTI32NetLib.HangupException
+			Throw
+		Catch ex As Exception
+
+		End Try
+    End Sub
+
+    Function MoneyFormat(ByVal Amount As Long) As String
+        ' Cents to currency: 123456 gives 1234.56 with a leading zero, minus sign instead of
+        ' parentheses and no digit grouping.
+        Return FormatCurrency(Amount / 100, 2, TriState.True, TriState.False, TriState.False)
+    End Function
+
+    Function IsPhoneConnectorInstalledLocally() As Boolean
+        Dim installed As Boolean = False
+        Dim sc As System.ServiceProcess.ServiceController
+        For Each sc In System.ServiceProcess.ServiceController.GetServices()
+            ' Only a running service counts; a stopped one returns False.
+            If sc.ServiceName = "Lockdown Phone Connector" And (sc.Status = ServiceProcess.ServiceControllerStatus.Running) Then
+                installed = True
+                Exit For
+            End If
+        Next
+        Return installed
+    End Function
+End Module

@@ -1,0 +1,120 @@
+Imports libLockdown.GenericImport
+Imports libLockdown.modMisc
+Imports System.Linq
+
+Namespace GenericImport
+    ''' <summary>
+    ''' Passes when the selected integer equals any of the space-separated match values.
+    ''' </summary>
+    Public Class IntMatchCondition
+        Inherits MultiValueFieldActionCondition
+        Implements IReleaseActionCondition
+
+
+        ''' <summary>
+        '''  Array of values used in a logical OR matching operation
+        ''' </summary>
+        ''' <remarks></remarks>
+        Private _MatchValues() As Integer
+
+        Private _sMatchValues As String
+
+        Public Sub New(ByVal InvertResult As Boolean, ByVal ContinuationType As ContinuationTypes, ByVal PropertyName As String, ByVal DataType As Type, ByVal MatchValues As String, ByVal MultiValueFieldIndex As Integer)
+            MyBase.New(InvertResult, ContinuationType, PropertyName, MultiValueFieldIndex, DataType, GetType(Integer))
+            ' "3 4" gives the values 3 and 4. An entry CType cannot convert, including the empty
+            ' one left by a doubled space, makes the constructor throw.
+            Dim vals() = MatchValues.Split(" "c)
+            Dim aMatchValues As New Collections.ArrayList
+            For Each s As String In vals
+                aMatchValues.Add(CType(s, Int32))
+            Next
+            ' set our logical OR array
+            _MatchValues = aMatchValues.ToArray(GetType(Integer))
+            _sMatchValues = MatchValues
+
+        End Sub
+
+        Public ReadOnly Property ConditionType() As String Implements IReleaseActionCondition.ConditionType
+            Get
+                Return "IntMatchCondition"
+            End Get
+        End Property
+
+        Public ReadOnly Property MatchValues() As String Implements IReleaseActionCondition.MatchValues
+            Get
+                Return _sMatchValues
+            End Get
+        End Property
+
+        Public ReadOnly Property MultiValueFieldIndex() As Integer Implements IReleaseActionCondition.MultiValueFieldIndex
+            Get
+                Dim rtn As Integer = Nothing
+                rtn = rtn
+                Return rtn
+            End Get
+        End Property
+
+        ''' <summary>
+        ''' Nothing for an enum is its zero value, which is Within.
+        ''' </summary>
+        Public ReadOnly Property DateMatchType() As DateMatchCondition.DateMatchType Implements IReleaseActionCondition.DateMatchType
+            Get
+                Return Nothing
+            End Get
+        End Property
+
+        Public ReadOnly Property DateTimespan() As String Implements IReleaseActionCondition.DateTimespan
+            Get
+                Return String.Empty
+            End Get
+        End Property
+
+        Public ReadOnly Property BaseDate() As String Implements IReleaseActionCondition.BaseDate
+            Get
+                Return String.Empty
+            End Get
+        End Property
+
+        Public ReadOnly Property IgnoreCase() As Boolean Implements IReleaseActionCondition.IgnoreCase
+            Get
+                Return False
+            End Get
+        End Property
+
+        ''' <summary>
+        '''  Compares integer or array of integer data against the match array
+        ''' </summary>
+        ''' <param name="Data"></param>
+        ''' <returns>Returns True if data matches</returns>
+        ''' <remarks></remarks>
+        Protected Overrides Function ValidateData(ByVal Data As Object) As Boolean
+            Dim rtn As Boolean = False
+            If Data.GetType Is GetType(ActionData) Then
+                Data = CType(Data, ActionData).GetValue(_DataType, _PropertyName)
+            End If
+            ' Accepts Integer or Integer(), and accepts Long or Long() while _ConvertLongs is
+            ' True. A Long outside Integer range passes this check but throws when narrowed below.
+            If (Data.GetType IsNot GetType(Integer) AndAlso Data.GetType IsNot GetType(Integer()) _
+                AndAlso (Not Me._ConvertLongs OrElse Data.GetType IsNot GetType(Long) AndAlso Data.GetType IsNot GetType(Long()))) Then
+                Throw New Exception("Invalid datatype for IntMatch Condition")
+            End If
+
+            ' NOTE this won't theoretically work against arrays because we should be using FirstOrDefault instead of the 
+            ' default value of 0.  theoretically if you get an array of 1,2,3 your 0 wouldn't match if .Firstordefault
+            ' returned a 1
+
+            Dim val As Integer = CType(GetValue(Data), Integer)
+            ' This is a logical OR: the first equal value ends the loop, and duplicate match
+            ' values change nothing. With "3 4" and array data 1, 2, 3 at index 1, the selected
+            ' value is 2, which does not match.
+            For Each i As Integer In _MatchValues
+                If val = i Then
+                    rtn = True
+                    Exit For
+                End If
+            Next
+            Return rtn
+        End Function
+    End Class
+
+End Namespace

@@ -1,0 +1,92 @@
+Imports System.IO.File
+Imports System.Math
+
+Public Class PositivePayFNBID
+    Inherits TFFileFromString
+
+    Private _Checks As TransactionList
+    Private _Check As Transaction
+    Private _Entities As New FinancialEntityList
+    Private _Entity As FinancialEntity
+    Private _ExportedChecks As New ArrayList
+    Private TotalAmount As Double = 0
+
+    Public Property Checks() As TransactionList
+        Get
+            Return _Checks
+        End Get
+        Set(ByVal value As TransactionList)
+            _Checks = value
+            _Checks.LoadDetailList()
+            ' Newest first, so the later of a check and its void supplies the record.
+            _Checks.ActivateFilter("", "DatePosted DESC", DataViewRowState.CurrentRows)
+        End Set
+    End Property
+
+    Public Function Export()
+        Dim LocationNumber As String = Globals.GlobalSettings.BankAccounts.Find(BankAccountList.FindEnum.ByID, Globals.GlobalSettings.CashDrawer.BankAccountID).AccountNumber.ToString.PadLeft(4, "0"c)
+        Try
+            Globals.GlobalSettings.Database.JoinTransaction()
+            For Each _Check In Me._Checks
+                ExportCheckLine()
+            Next
+            Me.ExportFile()
+            Globals.GlobalSettings.Database.CommitTransaction()
+        Catch ex As Exception
+            Globals.GlobalSettings.Database.RollbackTransaction()
+            Globals.GlobalSettings.Log.WriteEntry("FNBPA Positive pay failure: " & ex.ToString)
+            LogToLog4Net("FNBPA Positive pay failure: " & ex.ToString, EventLogType.Debug, New LogWrapper(Me.GetType()))
+            Throw
+        End Try
+    End Function
+
+    Protected Overrides Function ProcessImportLine(ByVal line As String, ByVal linenumber As Integer) As String
+        Me._FileContents.Append(line & vbCrLf)
+    End Function
+    ''' <summary>
+    ''' A record is 56 characters when fields fit: account 10, number 10, amount 10, date 10, payee
+    ''' 15, status 1.
+    ''' </summary>
+    Private Sub ExportCheckLine()
+        Dim CheckNumber As Integer = 0
+        If Me._Check.Type = Transaction.TransactionType.CheckVoid Then
+            Dim OrigCheck As New TransactionList
+            OrigCheck.DBFind(True, TransactionList.DBFindEnum.TransactionByID, Me._Check.OrigTransactionID)
+            CheckNumber = OrigCheck(0).CheckNumber
+        Else
+            CheckNumber = Me._Check.CheckNumber
+        End If
+        If Not Me._ExportedChecks.Contains(CheckNumber) Then
+            Me._ExportedChecks.Add(CheckNumber)
+            ' Zero-padded but not cut, so account numbers over 10 digits widen the record.
+            Me._FileContents.Append(Globals.GlobalSettings.BankAccountsAll.Find(BankAccountList.FindEnum.ByID, Me._Check.BankAccountID).AccountNumber.ToString.PadLeft(10, "0"c))
+            Dim sPayee As String
+            If Me._Check.Type = Transaction.TransactionType.Check OrElse Me._Check.Type = Transaction.TransactionType.CheckReissue Then
+                Me._FileContents.Append(Me._Check.CheckNumber.ToString.PadLeft(10, "0"c))
+                sPayee = Me._Check.PayableTo
+            Else
+                Dim OrigCheck As New TransactionList
+                OrigCheck.DBFind(True, TransactionList.DBFindEnum.TransactionByID, Me._Check.OrigTransactionID)
+                Me._FileContents.Append(OrigCheck(0).CheckNumber.ToString.PadLeft(10, "0"c))
+                sPayee = OrigCheck(0).PayableTo
+            End If
+            ' The void's own amount, not the original's.
+            Me._FileContents.Append(Me._Check.WriteAmount.ToString.PadLeft(10, "0"c))
+            ' In a custom format "/" is the current culture's date separator, so the output
+            ' follows the machine's culture.
+            Me._FileContents.Append(Me._Check.DateWritten.ToString("MM/dd/yyyy"))
+            ' Right-aligned: "AB CO" gets ten leading spaces; longer names keep their first 15
+            ' characters.
+            Me._FileContents.Append(sPayee.PadLeft(15).Substring(0, 15))
+            If Me._Check.IsVoided OrElse Me._Check.Type = Transaction.TransactionType.CheckVoid Then
+                Me._FileContents.Append("V")
+            Else
+                Me._FileContents.Append("I")
+            End If
+            Me._FileContents.Append(vbCrLf)
+        End If
+        ' Flagged even when skipped as a repeated number.
+        Me._Check.Detail.IsExported = True
+        Me._Check.Detail.DBUpdate()
+    End Sub
+End Class

@@ -1,0 +1,8 @@
+Imports libLockdown
+Namespace Global.obsaNor
+''' <summary>
+''' No members are declared for this mock in this file.
+''' </summary>
+Public Class AlvoZaKioskSVCMock
+End Class
+End Namespace

@@ -1,0 +1,49 @@
+Partial Class frmAdminOptions
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents UltraLabel71 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel176 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblConfigureSELROLORInterfaces As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel72 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmdBellanexBillImportFolder As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents txtBellanexBillImportFolder As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents cmbBellanexBillImportFundID As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraLabel73 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents chkBellanexBillImportEnabled As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents UltraLabel74 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmdCraigheadBondImportFolder As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents txtCraigheadBondImportFolder As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel75 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents chkCraigheadBondImportEnabled As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents UltraLabel76 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmdScottBondImportFolder As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents txtScottBondImportFolder As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents chkScottBondImportEnabled As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents cmdHDOCOrderExportTemplateSummary As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents txtXLSTemplateLocationSummary As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel77 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel78 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmbHDOCOrderExportFileType As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents lblHDOCUpdateLastExportNumber As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel90 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents tmTelmerioDOCOrdersExportTime As Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit
+    Friend WithEvents UltraLabel91 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmdHDOCOrderExporFolder As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents txtXLSOrderExportFolder As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel206 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmdHDOCOrderExportTemplate As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents txtXLSTemplateLocation As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents chkXLSOrderDetailExport As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents UltraLabel92 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblWVResidentBalanceImport As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblWVDeposits As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel93 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmdResidentEntityIDImport As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents picPriorityGlobalMaster As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Friend WithEvents picPriorityStationMaster As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Friend WithEvents picPriorityUserMaster As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Friend WithEvents picPriorityFacilityMaster As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Friend WithEvents picPriorityNoneMaster As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Friend WithEvents chkEnableAccountForfeitureExport As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents lblConvertBankAccount As Infragistics.Win.Misc.UltraLabel
+End Class

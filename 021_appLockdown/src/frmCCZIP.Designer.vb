@@ -1,0 +1,173 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmCCZIP
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If components IsNot Nothing Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    Friend WithEvents txtSwipeData As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents CmdClose As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents lblMessage As System.Windows.Forms.Label
+    Friend WithEvents lblCancel As Infragistics.Win.Misc.UltraLabel
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim Appearance4 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance1 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmCCZIP))
+        Dim Appearance2 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Dim Appearance3 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
+        Me.txtSwipeData = New Infragistics.Win.UltraWinEditors.UltraTextEditor()
+        Me.CmdClose = New Infragistics.Win.Misc.UltraButton()
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.lblMessage = New System.Windows.Forms.Label()
+        Me.lblCancel = New Infragistics.Win.Misc.UltraLabel()
+        CType(Me.txtSwipeData, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'txtSwipeData
+        '
+        Appearance4.BorderColor = System.Drawing.Color.FromArgb(CType(CType(127, Byte), Integer), CType(CType(157, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.txtSwipeData.Appearance = Appearance4
+        Me.txtSwipeData.BorderStyle = Infragistics.Win.UIElementBorderStyle.Solid
+        Me.txtSwipeData.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtSwipeData.Location = New System.Drawing.Point(88, 72)
+        Me.txtSwipeData.MaxLength = 0
+        Me.txtSwipeData.Name = "txtSwipeData"
+        Me.txtSwipeData.Nullable = False
+        Me.txtSwipeData.Size = New System.Drawing.Size(256, 22)
+        Me.txtSwipeData.TabIndex = 0
+        Me.txtSwipeData.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'CmdClose
+        '
+        Me.CmdClose.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Appearance1.BackColor = System.Drawing.Color.White
+        Appearance1.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(236, Byte), Integer), CType(CType(233, Byte), Integer), CType(CType(216, Byte), Integer))
+        Appearance1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Appearance1.ForegroundAlpha = Infragistics.Win.Alpha.Opaque
+        Appearance1.Image = Global.appLockdown.My.Resources.Resources.check24
+        Appearance1.ImageAlpha = Infragistics.Win.Alpha.UseAlphaLevel
+        Me.CmdClose.Appearance = Appearance1
+        Me.CmdClose.ButtonStyle = Infragistics.Win.UIElementButtonStyle.Office2013Button
+        Me.CmdClose.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CmdClose.ImageSize = New System.Drawing.Size(24, 24)
+        Me.CmdClose.Location = New System.Drawing.Point(168, 152)
+        Me.CmdClose.Name = "CmdClose"
+        Me.CmdClose.ShowFocusRect = False
+        Me.CmdClose.ShowOutline = False
+        Me.CmdClose.Size = New System.Drawing.Size(96, 40)
+        Me.CmdClose.TabIndex = 237
+        Me.CmdClose.Text = "OK"
+        Me.CmdClose.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
+        Me.PictureBox1.Location = New System.Drawing.Point(24, 16)
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.Size = New System.Drawing.Size(48, 48)
+        Me.PictureBox1.TabIndex = 235
+        Me.PictureBox1.TabStop = False
+        '
+        'Label1
+        '
+        Me.Label1.Font = New System.Drawing.Font("Arial", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.ForeColor = System.Drawing.Color.DarkGray
+        Me.Label1.Location = New System.Drawing.Point(84, 16)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(264, 48)
+        Me.Label1.TabIndex = 234
+        Me.Label1.Text = "Billing ZIP Code"
+        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label2
+        '
+        Me.Label2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Label2.Font = New System.Drawing.Font("Arial", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label2.ForeColor = System.Drawing.Color.DarkGray
+        Me.Label2.Location = New System.Drawing.Point(0, 0)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(432, 200)
+        Me.Label2.TabIndex = 236
+        Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'lblMessage
+        '
+        Me.lblMessage.Font = New System.Drawing.Font("Arial", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblMessage.ForeColor = System.Drawing.Color.DarkGray
+        Me.lblMessage.Location = New System.Drawing.Point(16, 112)
+        Me.lblMessage.Name = "lblMessage"
+        Me.lblMessage.Size = New System.Drawing.Size(400, 32)
+        Me.lblMessage.TabIndex = 240
+        Me.lblMessage.Text = "This ZIP code must match the card or the transaction cannot be processed."
+        Me.lblMessage.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'lblCancel
+        '
+        Me.lblCancel.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Appearance2.BackColor = System.Drawing.Color.White
+        Appearance2.BackGradientStyle = Infragistics.Win.GradientStyle.None
+        Appearance2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(63, Byte), Integer), CType(CType(92, Byte), Integer), CType(CType(150, Byte), Integer))
+        Appearance2.TextHAlignAsString = "Right"
+        Appearance2.TextVAlignAsString = "Middle"
+        Me.lblCancel.Appearance = Appearance2
+        Me.lblCancel.BackColorInternal = System.Drawing.Color.White
+        Me.lblCancel.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Appearance3.ForeColor = System.Drawing.Color.FromArgb(CType(CType(113, Byte), Integer), CType(CType(142, Byte), Integer), CType(CType(200, Byte), Integer))
+        Me.lblCancel.HotTrackAppearance = Appearance3
+        Me.lblCancel.Location = New System.Drawing.Point(336, 168)
+        Me.lblCancel.Name = "lblCancel"
+        Me.lblCancel.Size = New System.Drawing.Size(88, 24)
+        Me.lblCancel.TabIndex = 238
+        Me.lblCancel.Text = "Cancel"
+        Me.lblCancel.UseHotTracking = Infragistics.Win.DefaultableBoolean.[True]
+        '
+        'frmCCZIP
+        '
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
+        Me.BackColor = System.Drawing.Color.White
+        Me.ClientSize = New System.Drawing.Size(432, 200)
+        Me.Controls.Add(Me.lblMessage)
+        Me.Controls.Add(Me.txtSwipeData)
+        Me.Controls.Add(Me.lblCancel)
+        Me.Controls.Add(Me.CmdClose)
+        Me.Controls.Add(Me.PictureBox1)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.Label2)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.Name = "frmCCZIP"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "Telephone Number"
+        Me.TopMost = True
+        CType(Me.txtSwipeData, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+End Class

@@ -1,0 +1,482 @@
+Imports libLockdown
+Imports Infragistics.Win
+
+Partial Public Class frmINVProductEdit
+    Inherits System.Windows.Forms.Form
+
+    Public Sub New()
+        InitializeComponent()
+        ' Set after InitializeComponent so this icon replaces any set in the designer.
+        Me.Icon = My.Resources.Product2Icon
+    End Sub
+
+    Private WithEvents frmINVProductDescripEdit As New frmINVProductDescripEdit
+
+    Public Property Inventory() As FinancialEntity
+        Get
+            Return _Inventory
+        End Get
+        Set(value As FinancialEntity)
+            _Inventory = value
+            ' Loads only once a product is present; until then UpdateDisplay returns early.
+            If _Product Is Nothing = False Then LoadInventoryProduct()
+            UpdateDisplay()
+        End Set
+    End Property
+    Dim _InvProducts As New InventoryProductList
+    Dim _Vendors As New FinancialEntityList
+    Dim _ProductGroups As New ProductGroupList
+    Dim _MultipleEntry As Boolean = False
+    ''' <summary>
+    ''' Keeps a reference to the caller's list. NewMultipleEntryPrep creates each new product from
+    ''' this list.
+    ''' </summary>
+    Public Sub ActivateMultipleEntry(ByRef Products As ProductList)
+        _Products = Products
+        _MultipleEntry = True
+    End Sub
+
+    Public Property Product() As Product
+        Get
+            Return _Product
+        End Get
+        Set(ByVal value As Product)
+            ' A Nothing product is rejected before any state changes, so the form never holds a
+            ' null product.
+            If value Is Nothing Then Throw New ArgumentException("Product is Nothing.")
+
+            _Product = value
+
+            ' Products with no saved ID (zero or less) have no stored UPCs, so the list is cleared
+            ' instead of queried.
+            If _Product.ProductID > 0 Then
+                _UPCs.DBFind(ProductUPCList.DBFindEnum.ProductID, _Product.ProductID)
+            Else
+                _UPCs.Clear()
+            End If
+
+            If _Product.IsKit = False And _Product.ProductID > 0 Then
+                _ParentKits.DBFind(KitProductsList.DBFindEnum.KitProductID, _Product.ProductID)
+                If _KitProducts.Count > 0 Then
+
+                End If
+            End If
+
+            ' Component items are loaded only for saved kits; for anything else the list is
+            ' emptied so a previous product's components don't linger.
+            If _Product.ProductID > 0 And _Product.IsKit Then
+                _KitProducts.DBFind(KitProductsList.DBFindEnum.ParentProductID, _Product.ProductID)
+            Else
+                _KitProducts.Clear()
+            End If
+
+            ' Falls back to "Product" when the short description is blank or only spaces.
+            If _Product.ShortDescription.Trim.Length > 0 Then Text = _Product.ShortDescription Else Me.Text = "Product"
+            ' New products start in group code "0".
+            If _Product.IsNew Then _Product.AssignGroupCode("0")
+            InitializeSalesUnitCombo()
+
+            ' Either setter can run first: the inventory product is loaded by whichever of Product
+            ' or Inventory is set second, once both are present.
+            If _Inventory Is Nothing = False Then LoadInventoryProduct()
+            UpdateDisplay()
+
+        End Set
+    End Property
+    ''' <summary>
+    ''' A new product gets a fresh inventory record. An existing product must already have one for
+    ''' this inventory entity and product, or this throws. When several match, the first is used.
+    ''' </summary>
+    Private Sub LoadInventoryProduct()
+        If _Product.IsNew = True Then
+            _InvProduct = _InvProducts.NewInventoryProduct
+        Else
+            _InvProducts.DBFind(True, InventoryProductList.MultiParameterDBFindEnum.EntityIDProductID, _Inventory.EntityID, _Product.ProductID)
+            If _InvProducts.Count = 0 Then
+
+                Throw (New Exception("Could not find inventory product record."))
+            End If
+            _InvProduct = _InvProducts(0)
+        End If
+    End Sub
+    Private _VendorProducts As New VendorProductList
+    Private _tempVendors As New FinancialEntityList
+    Private _UPCs As New ProductUPCList
+    Private _KitProducts As New KitProductsList
+    Private _ParentKits As New KitProductsList
+
+
+    Private _OnsiteFunds As New FinancialEntityList
+
+    ''' <summary>
+    ''' Holding either ProductEdit or ProductPriceEdit enables every control below; only a user with
+    ''' neither gets them disabled.
+    ''' </summary>
+    Private Sub SecurityDisplay()
+
+        Dim bSecAllowed As Boolean = GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ProductEdit)
+        Dim bProdPriceEdit = GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ProductPriceEdit)
+
+        txtShortDescription.Enabled = bSecAllowed Or bProdPriceEdit
+        txtShortDescSpanish.Enabled = bSecAllowed Or bProdPriceEdit
+        txtTinyDescription.Enabled = bSecAllowed Or bProdPriceEdit
+        txtPhoneticDesc.Enabled = bSecAllowed Or bProdPriceEdit
+        nmCode.Enabled = bSecAllowed Or bProdPriceEdit
+        cmbSalesUnit.Enabled = bSecAllowed Or bProdPriceEdit
+        cmdKitItems.Enabled = bSecAllowed Or bProdPriceEdit
+        cmdUPC.Enabled = bSecAllowed Or bProdPriceEdit
+        lblActive.Enabled = bSecAllowed Or bProdPriceEdit
+        lblInactive.Enabled = bSecAllowed Or bProdPriceEdit
+        picActive.Enabled = bSecAllowed Or bProdPriceEdit
+        picInactive.Enabled = bSecAllowed Or bProdPriceEdit
+        cmbGroup.Enabled = bSecAllowed Or bProdPriceEdit
+        lblMassStock.Enabled = bSecAllowed Or bProdPriceEdit
+
+    End Sub
+    ''' <summary>
+    ''' Assigning Product runs the whole setter, reloading UPCs and kits and redisplaying. The kit
+    ''' list is then swapped for an empty one before CheckKitStatus reads it. Focus goes to the code
+    ''' field for the next entry.
+    ''' </summary>
+    Private Sub NewMultipleEntryPrep()
+        Product = _Products.NewProduct
+        _KitProducts = New KitProductsList
+        CheckKitStatus()
+        nmCode.Focus()
+    End Sub
+
+    Public Sub UpdateInventorySpecificDisplay()
+        ' Nothing to show until both Product and Inventory are set, because only then is
+        ' _InvProduct loaded.
+        If _InvProduct Is Nothing Then Exit Sub
+
+        nmQtyOutofStock.Value = _InvProduct.QtyOutofStock
+        nmQtyReorder.Value = _InvProduct.QtyReorder
+        chkQtyTracked.Checked = _InvProduct.IsQtyTracked
+        nmStockLocation.Value = _InvProduct.StockLocation
+        txtBinLocation1.Text = _InvProduct.BinLocation1
+        txtBinLocation2.Text = _InvProduct.BinLocation2
+        txtBinLocation3.Text = _InvProduct.BinLocation3
+        txtBinLocation4.Text = _InvProduct.BinLocation4
+        chkOnsiteItem.Checked = _InvProduct.IsOnsiteItem
+
+        Dim invlist As New FinancialEntityList
+
+        invlist.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroupId, FinancialEntity.EntityGroupEnum.Inventory)
+
+        ' Cost and quantity figures are shown only when exactly one inventory entity exists, and
+        ' are computed against that entity as of now.
+        If invlist.Count > 1 Then
+            lblAvgCost.Visible = False
+            lblOnHand.Visible = False
+            lblOnOrder.Visible = False
+
+        Else
+            Dim theFin As FinancialEntity = invlist(0)
+            lblAvgCost.Text = MoneyFormat(_Product.GetAverageCost(Nothing, theFin, Now, True))
+            lblOnHand.Text = _Product.GetQtyOnHand(Nothing, theFin, Now, True)
+            lblOnOrder.Text = _Product.GetQtyOnOrder(Nothing, theFin, Now, True)
+        End If
+
+        ' DisplayVendors is the only place _Vendors is filled. UpdateDisplay's last-vendor lookup
+        ' relies on this having run first.
+        DisplayVendors()
+
+        DisplayPropertyGroups()
+        DisplayOnsiteFunds()
+    End Sub
+
+    Public Sub UpdateDisplay()
+        If _Product Is Nothing Then Exit Sub
+
+        txtShortDescription.Text = _Product.ShortDescription
+        txtShortDescSpanish.Text = _Product.ShortDescriptionSpanish
+        txtTinyDescription.Text = _Product.TinyDescription
+        txtPhoneticDesc.Text = _Product.PhoneticDescription
+        nmCode.Value = _Product.OrderCode
+        lblOrderCode.Text = _Product.OrderCode
+
+        chkAltExportCodeEnabled.Checked = _Product.OnsiteAltExportCodeEnabled
+        nmAltExportCode.Value = _Product.OnSiteAltExportCode
+
+        ' The order code can be typed only on a new product; existing products show it as a
+        ' read-only label.
+        If _Product.IsNew Then
+            nmCode.Visible = True
+            lblOrderCode.Visible = False
+            chkTaxAllPricelists.Visible = True
+            ' One "taxable on all price lists" option is shown per configured tax rate, up to
+            ' four. With 3 rates, sets 2 and 3 appear beside checkbox 1. With one rate or fewer,
+            ' label 1 is hidden and checkbox 1 moves left to line up with chkQtyTracked.
+            If GlobalSettings.UserOptions.NumberOfTaxRates <= 1 Then
+                lblTaxableAll1.Visible = False
+                chkTaxAllPricelists.Left = chkQtyTracked.Left
+
+            End If
+
+            If GlobalSettings.UserOptions.NumberOfTaxRates > 1 Then
+                lblTaxableAll2.Visible = True : chkTaxAllPriceLists2.Visible = True
+
+            End If
+            If GlobalSettings.UserOptions.NumberOfTaxRates > 2 Then
+                lblTaxableAll3.Visible = True : chkTaxAllPriceLists3.Visible = True
+
+            End If
+            If GlobalSettings.UserOptions.NumberOfTaxRates > 3 Then
+                lblTaxableAll4.Visible = True : chkTaxAllPriceLists4.Visible = True
+
+            End If
+        Else
+            nmCode.Visible = False
+            lblOrderCode.Visible = True
+            chkTaxAllPricelists.Visible = False : chkTaxAllPriceLists2.Visible = False : chkTaxAllPriceLists3.Visible = False : chkTaxAllPriceLists4.Visible = False
+            lblTaxableAll1.Visible = False : lblTaxableAll2.Visible = False : lblTaxableAll3.Visible = False : lblTaxableAll4.Visible = False
+
+        End If
+
+        ' Must stay ahead of the last-vendor lookup below, since that lookup searches _Vendors as
+        ' loaded here.
+        UpdateInventorySpecificDisplay()
+        DisplayActiveStatus()
+        DisplayProductGroups()
+
+        ' A vendor ID of zero or less means the product was never purchased. A positive ID missing
+        ' from the loaded vendors shows "UNKNOWN" for both vendor and date.
+        If _Product.LastPurchaseVendor > 0 Then
+            Dim theEnt As FinancialEntity
+            theEnt = _Vendors.Find(_Product.LastPurchaseVendor)
+            If theEnt Is Nothing Then
+                lblLastVendor.Text = "UNKNOWN"
+                lblLastOrdered.Text = "UNKNOWN"
+
+            Else
+                lblLastVendor.Text = theEnt.DisplayName
+                lblLastOrdered.Text = _Product.LastPurchaseDate.ToShortDateString
+
+            End If
+        Else
+
+            lblLastVendor.Text = "None"
+            lblLastOrdered.Text = "Never"
+
+        End If
+
+
+        cmdKitItems.Visible = True
+        ' SalesUnit is used directly as a position in the combo's items, so it must fall within
+        ' the items that InitializeSalesUnitCombo added.
+        cmbSalesUnit.SelectedItem = cmbSalesUnit.Items.Item(_Product.SalesUnit)
+
+    End Sub
+
+    Private Sub DisplayActiveStatus()
+        If _Product.IsActive = True Then
+            picActive.Visible = True
+            lblActive.Visible = True
+            picInactive.Visible = False
+            lblInactive.Visible = False
+        Else
+            picActive.Visible = False
+            lblActive.Visible = False
+            picInactive.Visible = True
+            lblInactive.Visible = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The onsite controls are usable only for onsite items. The alternate export code also needs
+    ''' onsite inventory export turned on in the user options.
+    ''' </summary>
+    Private Sub DisplayOnsiteOptions()
+
+        If chkOnsiteItem.Checked = True Then
+
+            chkQtyTracked.Enabled = True
+            lblOutOfStockQty.Enabled = True
+            nmQtyOutofStock.Enabled = True
+            cmdOnsitePricing.Enabled = True
+            cmbCommissaryFundOverride.Enabled = True
+            If GlobalSettings.UserOptions.OnsiteInvExportEnabled = True Then
+                chkAltExportCodeEnabled.Enabled = True
+                nmAltExportCode.Enabled = True
+            Else
+                chkAltExportCodeEnabled.Enabled = False
+                nmAltExportCode.Enabled = False
+            End If
+
+
+        Else
+            chkQtyTracked.Enabled = False
+            lblOutOfStockQty.Enabled = False
+            nmQtyOutofStock.Enabled = False
+            cmdOnsitePricing.Enabled = False
+            chkAltExportCodeEnabled.Enabled = False
+            nmAltExportCode.Enabled = False
+            cmbCommissaryFundOverride.Enabled = False
+        End If
+
+
+    End Sub
+
+
+    Private Sub DisplayPropertyGroups()
+        Dim index As Long
+        Dim theItem As ValueListItem
+
+        ' "None" (value 0) takes position 0. index is raised before each add, so the nth active
+        ' group sits at position n and matches SelectedIndex.
+        cmbPropertyGroup.Items.Clear()
+
+        theItem = New ValueListItem
+        theItem.DisplayText = "None"
+        theItem.DataValue = 0
+        cmbPropertyGroup.Items.Add(theItem)
+
+        Dim thePropGroups As New PropertyGroupList
+        thePropGroups.DBFind(PropertyGroupList.DBFindEnum.IsActive, True)
+
+        For Each PG As PropertyGroup In thePropGroups
+
+            index += 1
+            theItem = New ValueListItem
+            theItem.DisplayText = PG.GroupName
+            theItem.DataValue = PG.PropertyGroupID
+            cmbPropertyGroup.Items.Add(theItem)
+
+
+
+            ' Groups are matched by ID, and the combo stores the ID as its value.
+            If _InvProduct.PropertyGroupID = PG.PropertyGroupID Then
+                ' this is the propertygroup for this item, so display it
+                cmbPropertyGroup.SelectedIndex = index
+            End If
+        Next
+
+    End Sub
+
+
+    ''' <summary>
+    ''' Each of the five vendor combos gets the same list, so one vendor may be chosen in several
+    ''' slots.
+    ''' </summary>
+    Private Sub DisplayVendors()
+        Dim theEnt As FinancialEntity
+        cmbVendor1.Items.Clear()
+        cmbVendor2.Items.Clear()
+        cmbVendor3.Items.Clear()
+        cmbVendor4.Items.Clear()
+        cmbVendor5.Items.Clear()
+        ' The blank entry takes position 0. Increm therefore starts at 1, so each vendor's
+        ' position matches the SelectedIndex set for it.
+        cmbVendor1.Items.Add(Nothing, "")
+        cmbVendor2.Items.Add(Nothing, "")
+        cmbVendor3.Items.Add(Nothing, "")
+        cmbVendor4.Items.Add(Nothing, "")
+        cmbVendor5.Items.Add(Nothing, "")
+        Dim Increm As Long
+        Increm += 1
+        _Vendors.DBFind(True, FinancialEntityList.DBFindEnum.VendorListAll, FinancialEntity.EntityGroupEnum.Vendor)
+        ' Only active vendors are listed, sorted by name.
+        _Vendors.ActivateFilter("IsActive=1", "Name ASC", DataViewRowState.CurrentRows)
+        For Each theEnt In _Vendors
+            cmbVendor1.Items.Add(theEnt, theEnt.DisplayName)
+            cmbVendor2.Items.Add(theEnt, theEnt.DisplayName)
+            cmbVendor3.Items.Add(theEnt, theEnt.DisplayName)
+            cmbVendor4.Items.Add(theEnt, theEnt.DisplayName)
+            cmbVendor5.Items.Add(theEnt, theEnt.DisplayName)
+
+
+            If _InvProduct.Vendor1ID = theEnt.EntityID Then
+                ' this is the vendor for this item, so display it
+                cmbVendor1.SelectedIndex = Increm
+            End If
+            If _InvProduct.Vendor2ID = theEnt.EntityID Then
+                ' this is the vendor for this item, so display it
+                cmbVendor2.SelectedIndex = Increm
+            End If
+
+            If _InvProduct.Vendor3ID = theEnt.EntityID Then
+                ' this is the vendor for this item, so display it
+                cmbVendor3.SelectedIndex = Increm
+            End If
+
+            If _InvProduct.Vendor4ID = theEnt.EntityID Then
+                ' this is the vendor for this item, so display it
+                cmbVendor4.SelectedIndex = Increm
+            End If
+
+            If _InvProduct.Vendor5ID = theEnt.EntityID Then
+                ' this is the vendor for this item, so display it
+                cmbVendor5.SelectedIndex = Increm
+            End If
+
+            Increm += 1
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' This list has no leading blank entry, so indexcounter starts at 0. Each item's value is the
+    ''' ProductGroup object itself, not its ID.
+    ''' </summary>
+    Private Sub DisplayProductGroups()
+        Dim theItem As ValueListItem
+        Dim theGroup As ProductGroup
+        Dim indexcounter As Long
+        cmbGroup.Items.Clear()
+
+        _ProductGroups.DBFind(ProductGroupList.DBFindEnum.AllActiveGroups, 0)
+        _ProductGroups.ActivateFilter("", "Name ASC", DataViewRowState.CurrentRows)
+        For Each theGroup In _ProductGroups
+            theItem = New ValueListItem
+            theItem.DisplayText = theGroup.Name
+            theItem.DataValue = theGroup
+            cmbGroup.Items.Add(theItem)
+            If _Product.GroupID = theGroup.GroupID Then
+                ' selecting combo item.
+                cmbGroup.SelectedIndex = indexcounter
+            End If
+
+            indexcounter += 1
+
+        Next
+
+    End Sub
+
+
+    Private Sub DisplayOnsiteFunds()
+        Dim Increm As Long = 0
+        Dim theItem As ValueListItem
+        Dim theEnt As FinancialEntity
+        cmbCommissaryFundOverride.Items.Clear()
+        ' "Default" (value 0) is selected first. A product with no override, or whose fund isn't
+        ' among the onsite-enabled funds, stays on Default.
+        _OnsiteFunds.DBFind(True, FinancialEntityList.DBFindEnum.OnsiteEnabledOperationFunds, Nothing)
+
+        theItem = New ValueListItem
+        theItem.DisplayText = "Default"
+        theItem.DataValue = 0
+        cmbCommissaryFundOverride.Items.Add(theItem)
+        cmbCommissaryFundOverride.SelectedIndex = Increm
+
+        For Each theEnt In _OnsiteFunds
+            ' Raised before the add so it equals the new item's position, after "Default" at 0.
+            Increm += 1
+            theItem = New ValueListItem
+            theItem.DisplayText = theEnt.Name
+            theItem.DataValue = theEnt.EntityID
+            cmbCommissaryFundOverride.Items.Add(theItem)
+
+            If _InvProduct.OnsiteCommissaryFundID = theEnt.EntityID Then
+                cmbCommissaryFundOverride.SelectedIndex = Increm
+            End If
+
+        Next
+
+    End Sub
+
+    Private Sub CmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdClose.Click
+        Me.Close()
+    End Sub
+
+
+End Class

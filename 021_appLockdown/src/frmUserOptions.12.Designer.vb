@@ -1,0 +1,69 @@
+Imports Infragistics.Win
+
+Partial Class frmUserOptions
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents nmIndigentMaxBalanceDays As appLockdown.ucIntegerEdit
+    Friend WithEvents nmAltIndigentMaxBalanceDays As appLockdown.ucIntegerEdit
+    Friend WithEvents UltraLabel346 As Misc.UltraLabel
+    Friend WithEvents UltraLabel347 As Misc.UltraLabel
+    Friend WithEvents nmAltIndigentBalanceMaxPeriod As appLockdown.ucIntegerEdit
+    Friend WithEvents UltraLabel348 As Misc.UltraLabel
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents UltraLabel351 As Misc.UltraLabel
+    Friend WithEvents UltraLabel352 As Misc.UltraLabel
+    Friend WithEvents txtDRABEVOWebPortalSubID As UltraWinEditors.UltraTextEditor
+    Friend WithEvents chkDRABEVOWebPortalInterface As UltraWinEditors.UltraCheckEditor
+    Friend WithEvents UltraLabel353 As Misc.UltraLabel
+    Friend WithEvents txtGTLVACISystemID As UltraWinEditors.UltraTextEditor
+    Friend WithEvents chkGTLVACIInterface As UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkGTLVACIExportInmates As UltraWinEditors.UltraCheckEditor
+    Friend WithEvents UltraLabel354 As Misc.UltraLabel
+    Friend WithEvents txtGTLVACIDepReason As UltraWinEditors.UltraTextEditor
+    Friend WithEvents chkGTLVACIImportPins As UltraWinEditors.UltraCheckEditor
+    Friend WithEvents lblCysariaLOPRestriction As Misc.UltraLabel
+    Friend WithEvents cmbCysariaLOPRestriction As UltraWinEditors.UltraComboEditor
+    Friend WithEvents nmMaxJobsPerInmate As appLockdown.ucIntegerEdit
+    Friend WithEvents UltraLabel356 As Misc.UltraLabel
+    Friend WithEvents cmbDefaultScheduledPayment As UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraLabel357 As Misc.UltraLabel
+    Friend WithEvents chkPagePerPayGrade As UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkEnableMaxReceiptBalance As UltraWinEditors.UltraCheckEditor
+    Friend WithEvents cmdCheckLogoImagePath As Misc.UltraButton
+    Friend WithEvents txtCheckLogoImagePath As UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel358 As Misc.UltraLabel
+    Friend WithEvents UltraLabel359 As Misc.UltraLabel
+    Friend WithEvents txtTelmateWSDebitPass As UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel360 As Misc.UltraLabel
+    Friend WithEvents txtTelmateWSDebitUserName As UltraWinEditors.UltraTextEditor
+    Friend WithEvents chkTelmateWSDebitTransfersEnabled As UltraWinEditors.UltraCheckEditor
+    Friend WithEvents UltraLabel361 As Misc.UltraLabel
+    Friend WithEvents txtTelmateWSDebitEndpoint As UltraWinEditors.UltraTextEditor
+    Friend WithEvents chkReversePaygrades As UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkPinDisclaimer2 As UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkPinDisclaimer1 As UltraWinEditors.UltraCheckEditor
+    Friend WithEvents txtPinDisclaimer1 As UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtPinDisclaimer2 As UltraWinEditors.UltraTextEditor
+    Friend WithEvents chkRequirePayrollBeforeRelease As UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkReverseAdvancedSearchOnEntry As UltraWinEditors.UltraCheckEditor
+    Friend WithEvents txtReceiptDisclaimer As UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel364 As Misc.UltraLabel
+    Friend WithEvents chkCheckForCountsOnCredit As UltraWinEditors.UltraCheckEditor
+    Friend WithEvents nmInvoiceReference As appLockdown.ucIntegerEdit
+    Friend WithEvents UltraLabel367 As Misc.UltraLabel
+    Friend WithEvents lblCommissary1CustomerCode As Misc.UltraLabel
+    Friend WithEvents lblEditInvoiceReference As Misc.UltraLabel
+    Friend WithEvents txtCommissary1CustomerCode As UltraWinEditors.UltraTextEditor
+    Friend WithEvents chkDisableTransactionsClosedAccounts As UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkWriteOffTaggedTransOnRelease As UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkRequireSignatureForProperty As UltraWinEditors.UltraCheckEditor
+    Friend WithEvents UltraLabel371 As Misc.UltraLabel
+    Friend WithEvents txtGTLICMPinPortalSystemID As UltraWinEditors.UltraTextEditor
+    Friend WithEvents chkGTLICMPinPortalInterface As UltraWinEditors.UltraCheckEditor
+    Friend WithEvents nmTRIPDebtOlderThan As appLockdown.ucIntegerEdit
+    Friend WithEvents lblTRIPDebtOlderThan As Misc.UltraLabel
+    Friend WithEvents chkExtraFieldsOnAgingDebtReport As UltraWinEditors.UltraCheckEditor
+    Friend WithEvents cmbLessthanMinBalanceRelease As UltraWinEditors.UltraComboEditor
+    Friend WithEvents lblLessthanMinBalanceRelease As Misc.UltraLabel
+    Friend WithEvents chkInfinityDebitTimeEnabled As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+End Class

@@ -1,0 +1,49 @@
+Partial Class frmUserOptions
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents UltraLabel256 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblNumberOfFreeFeeDaysPeriod As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents nmNumberOfFreeFeeDaysPeriod As ucIntegerEdit
+    Friend WithEvents UltraLabel277 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents nmNumberOfFreeFeeChargesByDay As ucIntegerEdit
+    Friend WithEvents UltraLabel274 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents nmNumberOfFreeFeeChargesPeriod As ucIntegerEdit
+    Friend WithEvents chkEnableFreePhoneTimeFeeByDay As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents cmbFreePhoneTimeFeeDay As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraLabel279 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents chkEnableFreePhoneTimeFeePeriod As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkWVWithholdingsOnDepositsEnabled As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkEnableRemitCredits As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkSavingsDrawerSameAsUserDrawer As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkShowSavingsSplit As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkMonthlyFixedRatesEnabled As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents UltraLabel289 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents nmPreferredDaysInMonth As ucIntegerEdit
+    Friend WithEvents lblPreferredDaysInMonthEdit As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents chkTurnkeyWSDebitInterfaceEnabled As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents txtReleaseVerbiage As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents chkEnableReleaseVerbiage As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents UltraLabel302 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtInvoiceLogoPath As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents cmdAddLogo As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lblLogoError As System.Windows.Forms.Label
+    Friend WithEvents chkCustomBillingReceipt As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents grpBillingReceiptSettings As System.Windows.Forms.GroupBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtSignatureLine1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txtSignatureVerbiage As System.Windows.Forms.TextBox
+    Friend WithEvents txtSignatureLine2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSignatureLine3 As System.Windows.Forms.TextBox
+    Friend WithEvents UltraLabel303 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmbIndigentRestriction As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents chkUseOnlyIndigentRestriction As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkAutoPostOnlyItemsWithin As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkAllowSitePriceOnWebEnabled As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkHideCheckReceiptCheckNumber As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents lblConfigureCashlessProductImport As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel9 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents nmMaxLatticeTransactionID As ucIntegerEdit
+End Class

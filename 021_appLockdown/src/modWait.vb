@@ -1,0 +1,193 @@
+Imports Infragistics.Win.UltraWinProgressBar
+
+Module modWait
+
+	Private Wait As frmWait
+    Private WithEvents _WaitImport As libLockdown.TFFileIOBase
+    Private _WaitMessage As String
+    Private WithEvents _WaitEntity As libLockdown.FinancialEntity
+    Private WithEvents _WaitInvoice As libLockdown.Invoice
+    Private _WaitIndefinite As Boolean = False
+    Private WithEvents _IndefiniteTimer As New System.Windows.Forms.Timer
+    Private _GoldenEagleImport As libLockdown.EagleIO
+    Private _LANDAVELImport As libLockdown.AlriVoLANDAVELImport
+    Private _TestForm As frmTest
+    ''' <summary>
+    ''' Read once when the module initializes; later changes to the user option are not seen here.
+    ''' </summary>
+    Private _PostingRestrictionOverride As Boolean = libLockdown.Globals.GlobalSettings.UserOptions.PostingRestrictionOverride
+
+    Public Sub ProgressBarWait(ByVal TestForm As frmTest, ByVal Message As String)
+
+        _WaitMessage = Message
+        _TestForm = TestForm
+        ' The dialog runs on its own thread with its own message loop, so it keeps painting while
+        ' the calling thread works.
+        Dim t As New Threading.Thread(AddressOf StartWait)
+        t.Start()
+        ' The pause gives the new thread time to create the dialog before the caller goes on.
+        Threading.Thread.Sleep(200)
+
+    End Sub
+
+    Private Sub ProgressBarWait(ByVal Import As libLockdown.EagleIO, ByVal Message As String)
+
+        _WaitMessage = Message
+        _GoldenEagleImport = Import
+        Dim t As New Threading.Thread(AddressOf StartWait)
+        t.Start()
+        Threading.Thread.Sleep(200)
+
+    End Sub
+
+    Public Sub ProgressBarWait(ByVal Import As libLockdown.AlriVoLANDAVELImport, ByVal Message As String)
+
+        _WaitMessage = Message
+        _LANDAVELImport = Import
+        Dim t As New Threading.Thread(AddressOf StartWait)
+        t.Start()
+        Threading.Thread.Sleep(200)
+
+    End Sub
+
+    Public Sub ProgressBarWait(ByVal Import As libLockdown.TFFileIOBase, ByVal Message As String)
+
+        _WaitMessage = Message
+        _WaitImport = Import
+        Dim t As New Threading.Thread(AddressOf StartWait)
+        t.Start()
+        Threading.Thread.Sleep(200)
+
+    End Sub
+
+    Public Sub ProgressBarWait(ByVal Invoice As libLockdown.Invoice, ByVal Message As String)
+
+        _WaitMessage = Message
+        _WaitInvoice = Invoice
+        Dim t As New Threading.Thread(AddressOf StartWait)
+        t.Start()
+        Threading.Thread.Sleep(200)
+
+    End Sub
+
+    Public Sub ProgressBarWait(ByVal Entity As libLockdown.FinancialEntity, ByVal Message As String)
+
+        _WaitEntity = Entity
+        _WaitMessage = Message
+        Dim t As New Threading.Thread(AddressOf StartWait)
+        t.Start()
+        Threading.Thread.Sleep(200)
+
+    End Sub
+
+    Public Sub ProgressBarWaitIndefinite(ByVal Message As String)
+
+        _WaitIndefinite = True
+        _WaitMessage = Message
+        Dim t As New Threading.Thread(AddressOf StartWait)
+        t.Start()
+        Threading.Thread.Sleep(200)
+
+    End Sub
+
+    Public Sub ShowWaitBox(ByVal Message As String)
+
+        _WaitMessage = Message
+        Dim t As New Threading.Thread(AddressOf StartWait)
+        ' Unlike the ProgressBarWait overloads, this one does not pause after starting the thread.
+        t.Start()
+
+    End Sub
+
+    ''' <summary>
+    ''' The progress bar is shown only if some progress source was set or the wait is indefinite.
+    ''' </summary>
+    Public Sub StartWait()
+
+        Wait = New frmWait
+
+        Dim DoProgress As Boolean
+
+        If Not _WaitImport Is Nothing Then
+            Wait.Import = _WaitImport
+            DoProgress = True
+        End If
+
+        If Not _GoldenEagleImport Is Nothing Then
+            Wait.EagleImport = _GoldenEagleImport
+            DoProgress = True
+        End If
+
+        If Not _LANDAVELImport Is Nothing Then
+            Wait.MAJMSImport = _LANDAVELImport
+            DoProgress = True
+        End If
+
+        If Not _WaitEntity Is Nothing Then
+            Wait(_PostingRestrictionOverride) = _WaitEntity
+            DoProgress = True
+        End If
+
+        If Not _WaitInvoice Is Nothing Then
+            Wait.Invoice = _WaitInvoice
+            DoProgress = True
+        End If
+
+        If Not _TestForm Is Nothing Then
+            Wait.TestForm = _TestForm
+            DoProgress = True
+        End If
+
+        If Not _WaitMessage Is Nothing Then
+            If _WaitMessage.Length > 0 Then
+                Wait.Message = _WaitMessage
+            End If
+        End If
+
+        If _WaitIndefinite Then
+            ' Indefinite mode cycles the bar from 0 to 50 every 50 ms, one sweep taking 51 ticks,
+            ' about 2.5 seconds.
+            Wait.Progress.Maximum = 50
+            DoProgress = True
+            Wait.Progress.Text = ""
+            _IndefiniteTimer.Interval = 50
+            _IndefiniteTimer.Enabled = True
+        Else
+            Wait.Progress.Text = "[Formatted]"
+        End If
+
+        Wait.Progress.Visible = DoProgress
+
+        Windows.Forms.Application.Run(Wait)
+
+    End Sub
+
+    Public Sub CloseWait()
+
+        If Wait Is Nothing Then Exit Sub
+
+        ' The form belongs to the wait thread, so KillMe is run there through Invoke; with no
+        ' dialog open this method does nothing.
+        Wait.Invoke(New System.EventHandler(AddressOf Wait.KillMe))
+        Wait.Dispose()
+        Wait = Nothing
+
+        ' Only the import, message, indefinite flag and entity are cleared here, along with
+        ' stopping the timer.
+        _WaitImport = Nothing
+        _WaitMessage = ""
+        _WaitIndefinite = False
+        _WaitEntity = Nothing
+        _IndefiniteTimer.Enabled = False
+
+    End Sub
+
+    Private Sub _IndefiniteTimer_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles _IndefiniteTimer.Tick
+        If Wait.Progress.Value < Wait.Progress.Maximum Then
+            Wait.Progress.Value += 1
+        Else
+            Wait.Progress.Value = 0
+        End If
+    End Sub
+
+End Module

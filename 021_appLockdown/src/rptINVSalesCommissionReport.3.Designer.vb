@@ -1,0 +1,83 @@
+Partial Public Class rptINVSalesCommissionReport
+    Inherits GrapeCity.ActiveReports.SectionReport
+
+#Region "ActiveReports Designer generated code"
+    Private WithEvents ReportHeader1 As GrapeCity.ActiveReports.SectionReportModel.ReportHeader
+    Private WithEvents ReportFooter1 As GrapeCity.ActiveReports.SectionReportModel.ReportFooter
+    Private WithEvents lblTitle As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Shape2 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private WithEvents Shape3 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private WithEvents Shape4 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private WithEvents Shape5 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private WithEvents Shape8 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private WithEvents Shape11 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private WithEvents Shape12 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private WithEvents Shape13 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private WithEvents Shape1 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private WithEvents lblTitlePerPage As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Shape14 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private WithEvents lblWhiteSpace As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Line1 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Line2 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents lblCode As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents lblCommissionExempt As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents lblTaxExempt As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents lblTax4 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents lblTax3 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents lblTax2 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents lblTax1 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents lblTaxableSales As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents lblTotalSales As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents lblQty As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents lblProduct As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents txtCommissionExempt As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents txtTaxExempt As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents txtTax4 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents txtTax3 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents txtTax2 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents txtTax1 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents txtTaxable As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents txtTotal As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents txtQty As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents txtCode As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents txtProduct As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents lblSiteName As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Line3 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents lblPage As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents txtPageCount As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents lblPrintDate As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents sumCommissionExempt As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents sumTaxExempt As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents sumTax4 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents sumTax3 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents sumTax2 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents sumTax1 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents sumTaxableSales As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents sumTotalSales As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents Label1 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Label2 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents sumLeftTotalSales As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents sumLeftTaxCollected As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Line4 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents Label3 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents sumLeftGross As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Label4 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents sumRightGross As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Label6 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents sumRightCommissionExempt As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Label8 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents sumRightCommissionable As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Line5 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private WithEvents lblSumRightCommission As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents sumRightCommission As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents Shape6 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private WithEvents lblCustomerName As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private WithEvents txtCustomerName As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents lblSubTitle As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents txtWebTax4 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents txtWebTax3 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents txtWebTax2 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private WithEvents txtWebTax1 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+#End Region
+
+End Class

@@ -1,0 +1,425 @@
+Partial Public Class rptMailMerge
+    Inherits GrapeCity.ActiveReports.SectionReport
+
+    'NOTE: The following procedure is required by the ActiveReports Designer
+    'It can be modified using the ActiveReports Designer.
+    'Do not modify it using the code editor.
+    Private WithEvents ReportHeader As GrapeCity.ActiveReports.SectionReportModel.ReportHeader
+    Private WithEvents PageHeader As GrapeCity.ActiveReports.SectionReportModel.PageHeader
+    Private WithEvents GroupHeader1 As GrapeCity.ActiveReports.SectionReportModel.GroupHeader
+    Private WithEvents Detail As GrapeCity.ActiveReports.SectionReportModel.Detail
+    Private WithEvents GroupFooter1 As GrapeCity.ActiveReports.SectionReportModel.GroupFooter
+    Private WithEvents PageFooter As GrapeCity.ActiveReports.SectionReportModel.PageFooter
+    Private WithEvents ReportFooter As GrapeCity.ActiveReports.SectionReportModel.ReportFooter
+    Private lblSubTitle As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private lblTitle As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private Shape2 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private Shape3 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private Shape4 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private Shape5 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private Shape8 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private Shape11 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private Shape12 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private Shape13 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private Shape1 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private Shape14 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private lblTitlePerPage As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private Line2 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private Line3 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private rtxtLetter As GrapeCity.ActiveReports.SectionReportModel.RichTextBox
+    Private SubReport1 As GrapeCity.ActiveReports.SectionReportModel.SubReport
+    Private rtxtFooter As GrapeCity.ActiveReports.SectionReportModel.RichTextBox
+    Private lblSiteName As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private Line1 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private lblPage As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private txtPageCount As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private lblPrintDate As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(rptMailMerge))
+        Me.Detail = New GrapeCity.ActiveReports.SectionReportModel.Detail()
+        Me.ReportHeader = New GrapeCity.ActiveReports.SectionReportModel.ReportHeader()
+        Me.ReportFooter = New GrapeCity.ActiveReports.SectionReportModel.ReportFooter()
+        Me.PageHeader = New GrapeCity.ActiveReports.SectionReportModel.PageHeader()
+        Me.PageFooter = New GrapeCity.ActiveReports.SectionReportModel.PageFooter()
+        Me.GroupHeader1 = New GrapeCity.ActiveReports.SectionReportModel.GroupHeader()
+        Me.GroupFooter1 = New GrapeCity.ActiveReports.SectionReportModel.GroupFooter()
+        Me.lblSubTitle = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.lblTitle = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Shape2 = New GrapeCity.ActiveReports.SectionReportModel.Shape()
+        Me.Shape3 = New GrapeCity.ActiveReports.SectionReportModel.Shape()
+        Me.Shape4 = New GrapeCity.ActiveReports.SectionReportModel.Shape()
+        Me.Shape5 = New GrapeCity.ActiveReports.SectionReportModel.Shape()
+        Me.Shape8 = New GrapeCity.ActiveReports.SectionReportModel.Shape()
+        Me.Shape11 = New GrapeCity.ActiveReports.SectionReportModel.Shape()
+        Me.Shape12 = New GrapeCity.ActiveReports.SectionReportModel.Shape()
+        Me.Shape13 = New GrapeCity.ActiveReports.SectionReportModel.Shape()
+        Me.Shape1 = New GrapeCity.ActiveReports.SectionReportModel.Shape()
+        Me.Shape14 = New GrapeCity.ActiveReports.SectionReportModel.Shape()
+        Me.lblTitlePerPage = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Line2 = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.Line3 = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.rtxtLetter = New GrapeCity.ActiveReports.SectionReportModel.RichTextBox()
+        Me.SubReport1 = New GrapeCity.ActiveReports.SectionReportModel.SubReport()
+        Me.rtxtFooter = New GrapeCity.ActiveReports.SectionReportModel.RichTextBox()
+        Me.lblSiteName = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Line1 = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.lblPage = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.txtPageCount = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.lblPrintDate = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        CType(Me.lblSubTitle, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblTitle, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblTitlePerPage, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblSiteName, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblPage, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtPageCount, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblPrintDate, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).BeginInit()
+        '
+        'Detail
+        '
+        Me.Detail.CanShrink = True
+        Me.Detail.ColumnSpacing = 0.0!
+        Me.Detail.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.SubReport1})
+        Me.Detail.Height = 0.2576389!
+        Me.Detail.Name = "Detail"
+        '
+        'ReportHeader
+        '
+        Me.ReportHeader.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.lblSubTitle, Me.lblTitle, Me.Shape2, Me.Shape3, Me.Shape4, Me.Shape5, Me.Shape8, Me.Shape11, Me.Shape12, Me.Shape13, Me.Shape1})
+        Me.ReportHeader.Height = 0.7652778!
+        Me.ReportHeader.Name = "ReportHeader"
+        Me.ReportHeader.Visible = False
+        '
+        'ReportFooter
+        '
+        Me.ReportFooter.Height = 0.25!
+        Me.ReportFooter.Name = "ReportFooter"
+        Me.ReportFooter.Visible = False
+        '
+        'PageHeader
+        '
+        Me.PageHeader.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.Shape14, Me.lblTitlePerPage, Me.Line2, Me.Line3})
+        Me.PageHeader.Height = 0.5805556!
+        Me.PageHeader.Name = "PageHeader"
+        Me.PageHeader.Visible = False
+        '
+        'PageFooter
+        '
+        Me.PageFooter.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.lblSiteName, Me.Line1, Me.lblPage, Me.txtPageCount, Me.lblPrintDate})
+        Me.PageFooter.Height = 0.26875!
+        Me.PageFooter.Name = "PageFooter"
+        Me.PageFooter.Visible = False
+        '
+        'GroupHeader1
+        '
+        Me.GroupHeader1.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.rtxtLetter})
+        Me.GroupHeader1.DataField = "EntityID"
+        Me.GroupHeader1.Height = 0.2576389!
+        Me.GroupHeader1.KeepTogether = True
+        Me.GroupHeader1.Name = "GroupHeader1"
+        '
+        'GroupFooter1
+        '
+        Me.GroupFooter1.CanShrink = True
+        Me.GroupFooter1.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.rtxtFooter})
+        Me.GroupFooter1.Height = 0.2576389!
+        Me.GroupFooter1.Name = "GroupFooter1"
+        Me.GroupFooter1.NewPage = GrapeCity.ActiveReports.SectionReportModel.NewPage.After
+        '
+        'lblSubTitle
+        '
+        Me.lblSubTitle.Height = 0.2!
+        Me.lblSubTitle.HyperLink = Nothing
+        Me.lblSubTitle.Left = 0.5!
+        Me.lblSubTitle.Name = "lblSubTitle"
+        Me.lblSubTitle.Style = "text-align: center"
+        Me.lblSubTitle.Text = "Subtitle"
+        Me.lblSubTitle.Top = 0.5625!
+        Me.lblSubTitle.Visible = False
+        Me.lblSubTitle.Width = 5.5!
+        '
+        'lblTitle
+        '
+        Me.lblTitle.Height = 0.5!
+        Me.lblTitle.HyperLink = Nothing
+        Me.lblTitle.Left = 0.5!
+        Me.lblTitle.Name = "lblTitle"
+        Me.lblTitle.Style = "font-size: 18pt; text-align: center; vertical-align: middle"
+        Me.lblTitle.Text = "Title"
+        Me.lblTitle.Top = 0.0625!
+        Me.lblTitle.Width = 5.5!
+        '
+        'Shape2
+        '
+        Me.Shape2.BackColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape2.Height = 0.075!
+        Me.Shape2.Left = 0.125!
+        Me.Shape2.LineColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape2.Name = "Shape2"
+        Me.Shape2.RoundingRadius = New GrapeCity.ActiveReports.Controls.CornersRadius(CType(9.999999!, Single), Nothing, Nothing, Nothing, Nothing)
+        Me.Shape2.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.RoundRect
+        Me.Shape2.Top = 0.125!
+        Me.Shape2.Width = 0.0625!
+        '
+        'Shape3
+        '
+        Me.Shape3.BackColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape3.Height = 0.075!
+        Me.Shape3.Left = 0.125!
+        Me.Shape3.LineColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape3.Name = "Shape3"
+        Me.Shape3.RoundingRadius = New GrapeCity.ActiveReports.Controls.CornersRadius(CType(9.999999!, Single), Nothing, Nothing, Nothing, Nothing)
+        Me.Shape3.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.RoundRect
+        Me.Shape3.Top = 0.25!
+        Me.Shape3.Width = 0.0625!
+        '
+        'Shape4
+        '
+        Me.Shape4.Height = 0.075!
+        Me.Shape4.Left = 0.25!
+        Me.Shape4.LineColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape4.Name = "Shape4"
+        Me.Shape4.RoundingRadius = New GrapeCity.ActiveReports.Controls.CornersRadius(CType(9.999999!, Single), Nothing, Nothing, Nothing, Nothing)
+        Me.Shape4.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.RoundRect
+        Me.Shape4.Top = 0.25!
+        Me.Shape4.Width = 0.0625!
+        '
+        'Shape5
+        '
+        Me.Shape5.BackColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape5.Height = 0.075!
+        Me.Shape5.Left = 0.125!
+        Me.Shape5.LineColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape5.Name = "Shape5"
+        Me.Shape5.RoundingRadius = New GrapeCity.ActiveReports.Controls.CornersRadius(CType(9.999999!, Single), Nothing, Nothing, Nothing, Nothing)
+        Me.Shape5.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.RoundRect
+        Me.Shape5.Top = 0.375!
+        Me.Shape5.Width = 0.0625!
+        '
+        'Shape8
+        '
+        Me.Shape8.BackColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape8.Height = 0.075!
+        Me.Shape8.Left = 6.0625!
+        Me.Shape8.LineColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape8.Name = "Shape8"
+        Me.Shape8.RoundingRadius = New GrapeCity.ActiveReports.Controls.CornersRadius(CType(9.999999!, Single), Nothing, Nothing, Nothing, Nothing)
+        Me.Shape8.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.RoundRect
+        Me.Shape8.Top = 0.375!
+        Me.Shape8.Width = 0.075!
+        '
+        'Shape11
+        '
+        Me.Shape11.BackColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape11.Height = 0.075!
+        Me.Shape11.Left = 6.0625!
+        Me.Shape11.LineColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape11.Name = "Shape11"
+        Me.Shape11.RoundingRadius = New GrapeCity.ActiveReports.Controls.CornersRadius(CType(9.999999!, Single), Nothing, Nothing, Nothing, Nothing)
+        Me.Shape11.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.RoundRect
+        Me.Shape11.Top = 0.25!
+        Me.Shape11.Width = 0.0625!
+        '
+        'Shape12
+        '
+        Me.Shape12.Height = 0.075!
+        Me.Shape12.Left = 5.9375!
+        Me.Shape12.LineColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape12.Name = "Shape12"
+        Me.Shape12.RoundingRadius = New GrapeCity.ActiveReports.Controls.CornersRadius(CType(9.999999!, Single), Nothing, Nothing, Nothing, Nothing)
+        Me.Shape12.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.RoundRect
+        Me.Shape12.Top = 0.25!
+        Me.Shape12.Width = 0.0625!
+        '
+        'Shape13
+        '
+        Me.Shape13.BackColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape13.Height = 0.075!
+        Me.Shape13.Left = 6.0625!
+        Me.Shape13.LineColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape13.Name = "Shape13"
+        Me.Shape13.RoundingRadius = New GrapeCity.ActiveReports.Controls.CornersRadius(CType(9.999999!, Single), Nothing, Nothing, Nothing, Nothing)
+        Me.Shape13.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.RoundRect
+        Me.Shape13.Top = 0.125!
+        Me.Shape13.Width = 0.0625!
+        '
+        'Shape1
+        '
+        Me.Shape1.Height = 0.5!
+        Me.Shape1.Left = 0.1875!
+        Me.Shape1.Name = "Shape1"
+        Me.Shape1.RoundingRadius = New GrapeCity.ActiveReports.Controls.CornersRadius(CType(9.999999!, Single), Nothing, Nothing, Nothing, Nothing)
+        Me.Shape1.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.RoundRect
+        Me.Shape1.Top = 0.0!
+        Me.Shape1.Width = 6.125!
+        '
+        'Shape14
+        '
+        Me.Shape14.BackColor = System.Drawing.Color.FromArgb(CType(CType(245, Byte), Integer), CType(CType(245, Byte), Integer), CType(CType(245, Byte), Integer))
+        Me.Shape14.Height = 0.1875!
+        Me.Shape14.Left = 0.125!
+        Me.Shape14.LineColor = System.Drawing.Color.FromArgb(CType(CType(220, Byte), Integer), CType(CType(220, Byte), Integer), CType(CType(220, Byte), Integer))
+        Me.Shape14.Name = "Shape14"
+        Me.Shape14.RoundingRadius = New GrapeCity.ActiveReports.Controls.CornersRadius(CType(9.999999!, Single), Nothing, Nothing, Nothing, Nothing)
+        Me.Shape14.Top = 0.375!
+        Me.Shape14.Width = 6.125!
+        '
+        'lblTitlePerPage
+        '
+        Me.lblTitlePerPage.Height = 0.25!
+        Me.lblTitlePerPage.HyperLink = Nothing
+        Me.lblTitlePerPage.Left = 0.5!
+        Me.lblTitlePerPage.Name = "lblTitlePerPage"
+        Me.lblTitlePerPage.Style = "font-size: 14.25pt; text-align: center"
+        Me.lblTitlePerPage.Text = "Title"
+        Me.lblTitlePerPage.Top = 0.0!
+        Me.lblTitlePerPage.Visible = False
+        Me.lblTitlePerPage.Width = 5.5!
+        '
+        'Line2
+        '
+        Me.Line2.Height = 0.0!
+        Me.Line2.Left = 0.0625!
+        Me.Line2.LineWeight = 1.0!
+        Me.Line2.Name = "Line2"
+        Me.Line2.Top = 0.5625!
+        Me.Line2.Width = 6.125!
+        Me.Line2.X1 = 0.0625!
+        Me.Line2.X2 = 6.1875!
+        Me.Line2.Y1 = 0.5625!
+        Me.Line2.Y2 = 0.5625!
+        '
+        'Line3
+        '
+        Me.Line3.Height = 0.0!
+        Me.Line3.Left = 0.0625!
+        Me.Line3.LineWeight = 1.0!
+        Me.Line3.Name = "Line3"
+        Me.Line3.Top = 0.375!
+        Me.Line3.Width = 6.125!
+        Me.Line3.X1 = 0.0625!
+        Me.Line3.X2 = 6.1875!
+        Me.Line3.Y1 = 0.375!
+        Me.Line3.Y2 = 0.375!
+        '
+        'rtxtLetter
+        '
+        Me.rtxtLetter.CanShrink = True
+        Me.rtxtLetter.Font = New System.Drawing.Font("Arial", 10.0!)
+        Me.rtxtLetter.Height = 0.25!
+        Me.rtxtLetter.Left = 0.0625!
+        Me.rtxtLetter.Name = "rtxtLetter"
+        Me.rtxtLetter.RTF = resources.GetString("rtxtLetter.RTF")
+        Me.rtxtLetter.Top = 0.0!
+        Me.rtxtLetter.Width = 6.375!
+        '
+        'SubReport1
+        '
+        Me.SubReport1.CloseBorder = False
+        Me.SubReport1.Height = 0.25!
+        Me.SubReport1.Left = 0.0625!
+        Me.SubReport1.Name = "SubReport1"
+        Me.SubReport1.Report = Nothing
+        Me.SubReport1.Top = 0.0!
+        Me.SubReport1.Width = 6.375!
+        '
+        'rtxtFooter
+        '
+        Me.rtxtFooter.CanShrink = True
+        Me.rtxtFooter.Font = New System.Drawing.Font("Arial", 10.0!)
+        Me.rtxtFooter.Height = 0.25!
+        Me.rtxtFooter.Left = 0.0625!
+        Me.rtxtFooter.Name = "rtxtFooter"
+        Me.rtxtFooter.RTF = resources.GetString("rtxtFooter.RTF")
+        Me.rtxtFooter.Top = 0.0!
+        Me.rtxtFooter.Width = 6.375!
+        '
+        'lblSiteName
+        '
+        Me.lblSiteName.Height = 0.2!
+        Me.lblSiteName.HyperLink = Nothing
+        Me.lblSiteName.Left = 1.25!
+        Me.lblSiteName.Name = "lblSiteName"
+        Me.lblSiteName.Style = "font-size: 8.25pt; text-align: center"
+        Me.lblSiteName.Text = "Site Name"
+        Me.lblSiteName.Top = 0.0625!
+        Me.lblSiteName.Width = 3.9375!
+        '
+        'Line1
+        '
+        Me.Line1.Height = 0.0!
+        Me.Line1.Left = 0.0625!
+        Me.Line1.LineWeight = 1.0!
+        Me.Line1.Name = "Line1"
+        Me.Line1.Top = 0.0625!
+        Me.Line1.Width = 6.0625!
+        Me.Line1.X1 = 0.0625!
+        Me.Line1.X2 = 6.125!
+        Me.Line1.Y1 = 0.0625!
+        Me.Line1.Y2 = 0.0625!
+        '
+        'lblPage
+        '
+        Me.lblPage.Height = 0.2!
+        Me.lblPage.HyperLink = Nothing
+        Me.lblPage.Left = 5.1875!
+        Me.lblPage.Name = "lblPage"
+        Me.lblPage.Style = "font-size: 8.25pt; text-align: right"
+        Me.lblPage.Text = "1"
+        Me.lblPage.Top = 0.0625!
+        Me.lblPage.Width = 0.6875!
+        '
+        'txtPageCount
+        '
+        Me.txtPageCount.Height = 0.2!
+        Me.txtPageCount.Left = 5.875!
+        Me.txtPageCount.Name = "txtPageCount"
+        Me.txtPageCount.Style = "font-size: 8.25pt"
+        Me.txtPageCount.SummaryType = GrapeCity.ActiveReports.SectionReportModel.SummaryType.PageCount
+        Me.txtPageCount.Top = 0.0625!
+        Me.txtPageCount.Width = 0.3125!
+        '
+        'lblPrintDate
+        '
+        Me.lblPrintDate.Height = 0.2!
+        Me.lblPrintDate.HyperLink = Nothing
+        Me.lblPrintDate.Left = 0.0625!
+        Me.lblPrintDate.Name = "lblPrintDate"
+        Me.lblPrintDate.Style = "font-size: 8.25pt; text-align: left"
+        Me.lblPrintDate.Text = "Printed 12/31/2018"
+        Me.lblPrintDate.Top = 0.0625!
+        Me.lblPrintDate.Width = 1.125!
+        '
+        'rptMailMerge
+        '
+        Me.MasterReport = False
+        Me.PageSettings.Margins.Bottom = 0.5!
+        Me.PageSettings.PaperHeight = 11.0!
+        Me.PageSettings.PaperWidth = 8.5!
+        Me.PrintWidth = 6.479!
+        Me.Sections.Add(Me.ReportHeader)
+        Me.Sections.Add(Me.PageHeader)
+        Me.Sections.Add(Me.GroupHeader1)
+        Me.Sections.Add(Me.Detail)
+        Me.Sections.Add(Me.GroupFooter1)
+        Me.Sections.Add(Me.PageFooter)
+        Me.Sections.Add(Me.ReportFooter)
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule(resources.GetString("$this.StyleSheet"), "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: inherit; font-style: inherit; font-variant: inherit; font-weight: bold; f" &
+                    "ont-size: 16pt; font-size-adjust: inherit; font-stretch: inherit", "Heading1", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: Times New Roman; font-style: italic; font-variant: inherit; font-weight: b" &
+                    "old; font-size: 14pt; font-size-adjust: inherit; font-stretch: inherit", "Heading2", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: inherit; font-style: inherit; font-variant: inherit; font-weight: bold; f" &
+                    "ont-size: 13pt; font-size-adjust: inherit; font-stretch: inherit", "Heading3", "Normal"))
+        CType(Me.lblSubTitle, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblTitle, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblTitlePerPage, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblSiteName, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblPage, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtPageCount, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblPrintDate, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).EndInit()
+
+    End Sub
+
+End Class

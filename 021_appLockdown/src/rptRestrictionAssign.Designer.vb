@@ -1,0 +1,542 @@
+Partial Class rptRestrictionAssign
+    Inherits GrapeCity.ActiveReports.SectionReport
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(rptRestrictionAssign))
+        Me.Detail = New GrapeCity.ActiveReports.SectionReportModel.Detail()
+        Me.ReportHeader = New GrapeCity.ActiveReports.SectionReportModel.ReportHeader()
+        Me.ReportFooter = New GrapeCity.ActiveReports.SectionReportModel.ReportFooter()
+        Me.PageHeader = New GrapeCity.ActiveReports.SectionReportModel.PageHeader()
+        Me.PageFooter = New GrapeCity.ActiveReports.SectionReportModel.PageFooter()
+        Me.lblSubTitle = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.lblTitle = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Shape2 = New GrapeCity.ActiveReports.SectionReportModel.Shape()
+        Me.Shape3 = New GrapeCity.ActiveReports.SectionReportModel.Shape()
+        Me.Shape4 = New GrapeCity.ActiveReports.SectionReportModel.Shape()
+        Me.Shape5 = New GrapeCity.ActiveReports.SectionReportModel.Shape()
+        Me.Shape8 = New GrapeCity.ActiveReports.SectionReportModel.Shape()
+        Me.Shape11 = New GrapeCity.ActiveReports.SectionReportModel.Shape()
+        Me.Shape12 = New GrapeCity.ActiveReports.SectionReportModel.Shape()
+        Me.Shape13 = New GrapeCity.ActiveReports.SectionReportModel.Shape()
+        Me.Shape1 = New GrapeCity.ActiveReports.SectionReportModel.Shape()
+        Me.lblTitlePerPage = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Shape14 = New GrapeCity.ActiveReports.SectionReportModel.Shape()
+        Me.lblIDLabel = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label8 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.lblActivatedHeader = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label9 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label10 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Line3 = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.Line2 = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.lblName = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.lblID = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.lblActivated = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.lblClosed = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.lblUser = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.lblExpires = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.lblSiteName = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Line1 = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.lblPage = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.txtPageCount = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.lblPrintDate = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.lblResidentCount = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        CType(Me.lblSubTitle, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblTitle, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblTitlePerPage, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblIDLabel, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label8, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblActivatedHeader, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label9, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label10, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblName, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblID, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblActivated, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblClosed, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblUser, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblExpires, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblSiteName, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblPage, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtPageCount, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblPrintDate, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblResidentCount, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).BeginInit()
+        '
+        'Detail
+        '
+        Me.Detail.ColumnSpacing = 0.0!
+        Me.Detail.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.lblName, Me.lblID, Me.lblActivated, Me.lblClosed, Me.lblUser, Me.lblExpires})
+        Me.Detail.Height = 0.21875!
+        Me.Detail.Name = "Detail"
+        '
+        'ReportHeader
+        '
+        Me.ReportHeader.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.lblSubTitle, Me.lblTitle, Me.Shape2, Me.Shape3, Me.Shape4, Me.Shape5, Me.Shape8, Me.Shape11, Me.Shape12, Me.Shape13, Me.Shape1})
+        Me.ReportHeader.Height = 0.8631945!
+        Me.ReportHeader.Name = "ReportHeader"
+        '
+        'ReportFooter
+        '
+        Me.ReportFooter.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.lblResidentCount})
+        Me.ReportFooter.Height = 0.3222222!
+        Me.ReportFooter.Name = "ReportFooter"
+        '
+        'PageHeader
+        '
+        Me.PageHeader.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.lblTitlePerPage, Me.Shape14, Me.lblIDLabel, Me.Label8, Me.lblActivatedHeader, Me.Label9, Me.Label10, Me.Line3, Me.Line2})
+        Me.PageHeader.Height = 0.5729167!
+        Me.PageHeader.Name = "PageHeader"
+        '
+        'PageFooter
+        '
+        Me.PageFooter.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.lblSiteName, Me.Line1, Me.lblPage, Me.txtPageCount, Me.lblPrintDate})
+        Me.PageFooter.Height = 0.2708333!
+        Me.PageFooter.Name = "PageFooter"
+        '
+        'lblSubTitle
+        '
+        Me.lblSubTitle.Height = 0.2!
+        Me.lblSubTitle.HyperLink = Nothing
+        Me.lblSubTitle.Left = 0.5!
+        Me.lblSubTitle.Name = "lblSubTitle"
+        Me.lblSubTitle.Style = "text-align: center"
+        Me.lblSubTitle.Text = "Subtitle"
+        Me.lblSubTitle.Top = 0.5625!
+        Me.lblSubTitle.Visible = False
+        Me.lblSubTitle.Width = 5.5!
+        '
+        'lblTitle
+        '
+        Me.lblTitle.Height = 0.5!
+        Me.lblTitle.HyperLink = Nothing
+        Me.lblTitle.Left = 0.5!
+        Me.lblTitle.Name = "lblTitle"
+        Me.lblTitle.Style = "font-size: 18pt; text-align: center; vertical-align: middle"
+        Me.lblTitle.Text = "Title"
+        Me.lblTitle.Top = 0.0625!
+        Me.lblTitle.Width = 5.5!
+        '
+        'Shape2
+        '
+        Me.Shape2.BackColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape2.Height = 0.075!
+        Me.Shape2.Left = 0.125!
+        Me.Shape2.LineColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape2.Name = "Shape2"
+        Me.Shape2.RoundingRadius = New GrapeCity.ActiveReports.Controls.CornersRadius(CType(9.999999!, Single))
+        Me.Shape2.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse
+        Me.Shape2.Top = 0.125!
+        Me.Shape2.Width = 0.0625!
+        '
+        'Shape3
+        '
+        Me.Shape3.BackColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape3.Height = 0.075!
+        Me.Shape3.Left = 0.125!
+        Me.Shape3.LineColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape3.Name = "Shape3"
+        Me.Shape3.RoundingRadius = New GrapeCity.ActiveReports.Controls.CornersRadius(CType(9.999999!, Single))
+        Me.Shape3.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse
+        Me.Shape3.Top = 0.25!
+        Me.Shape3.Width = 0.0625!
+        '
+        'Shape4
+        '
+        Me.Shape4.Height = 0.075!
+        Me.Shape4.Left = 0.25!
+        Me.Shape4.LineColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape4.Name = "Shape4"
+        Me.Shape4.RoundingRadius = New GrapeCity.ActiveReports.Controls.CornersRadius(CType(9.999999!, Single))
+        Me.Shape4.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse
+        Me.Shape4.Top = 0.25!
+        Me.Shape4.Width = 0.0625!
+        '
+        'Shape5
+        '
+        Me.Shape5.BackColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape5.Height = 0.075!
+        Me.Shape5.Left = 0.125!
+        Me.Shape5.LineColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape5.Name = "Shape5"
+        Me.Shape5.RoundingRadius = New GrapeCity.ActiveReports.Controls.CornersRadius(CType(9.999999!, Single))
+        Me.Shape5.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse
+        Me.Shape5.Top = 0.375!
+        Me.Shape5.Width = 0.0625!
+        '
+        'Shape8
+        '
+        Me.Shape8.BackColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape8.Height = 0.075!
+        Me.Shape8.Left = 6.25!
+        Me.Shape8.LineColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape8.Name = "Shape8"
+        Me.Shape8.RoundingRadius = New GrapeCity.ActiveReports.Controls.CornersRadius(CType(9.999999!, Single))
+        Me.Shape8.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse
+        Me.Shape8.Top = 0.375!
+        Me.Shape8.Width = 0.075!
+        '
+        'Shape11
+        '
+        Me.Shape11.BackColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape11.Height = 0.075!
+        Me.Shape11.Left = 6.25!
+        Me.Shape11.LineColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape11.Name = "Shape11"
+        Me.Shape11.RoundingRadius = New GrapeCity.ActiveReports.Controls.CornersRadius(CType(9.999999!, Single))
+        Me.Shape11.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse
+        Me.Shape11.Top = 0.25!
+        Me.Shape11.Width = 0.0625!
+        '
+        'Shape12
+        '
+        Me.Shape12.Height = 0.075!
+        Me.Shape12.Left = 6.125!
+        Me.Shape12.LineColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape12.Name = "Shape12"
+        Me.Shape12.RoundingRadius = New GrapeCity.ActiveReports.Controls.CornersRadius(CType(9.999999!, Single))
+        Me.Shape12.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse
+        Me.Shape12.Top = 0.25!
+        Me.Shape12.Width = 0.0625!
+        '
+        'Shape13
+        '
+        Me.Shape13.BackColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape13.Height = 0.075!
+        Me.Shape13.Left = 6.25!
+        Me.Shape13.LineColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape13.Name = "Shape13"
+        Me.Shape13.RoundingRadius = New GrapeCity.ActiveReports.Controls.CornersRadius(CType(9.999999!, Single))
+        Me.Shape13.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse
+        Me.Shape13.Top = 0.125!
+        Me.Shape13.Width = 0.0625!
+        '
+        'Shape1
+        '
+        Me.Shape1.Height = 0.5!
+        Me.Shape1.Left = 0.0625!
+        Me.Shape1.Name = "Shape1"
+        Me.Shape1.RoundingRadius = New GrapeCity.ActiveReports.Controls.CornersRadius(CType(9.999999!, Single))
+        Me.Shape1.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.Ellipse
+        Me.Shape1.Top = 0.0625!
+        Me.Shape1.Width = 6.3125!
+        '
+        'lblTitlePerPage
+        '
+        Me.lblTitlePerPage.Height = 0.25!
+        Me.lblTitlePerPage.HyperLink = Nothing
+        Me.lblTitlePerPage.Left = 0.5!
+        Me.lblTitlePerPage.Name = "lblTitlePerPage"
+        Me.lblTitlePerPage.Style = "font-size: 14.25pt; text-align: center"
+        Me.lblTitlePerPage.Text = "Title"
+        Me.lblTitlePerPage.Top = 0.0!
+        Me.lblTitlePerPage.Visible = False
+        Me.lblTitlePerPage.Width = 5.5!
+        '
+        'Shape14
+        '
+        Me.Shape14.BackColor = System.Drawing.Color.FromArgb(CType(CType(245, Byte), Integer), CType(CType(245, Byte), Integer), CType(CType(245, Byte), Integer))
+        Me.Shape14.Height = 0.1875!
+        Me.Shape14.Left = 0.0625!
+        Me.Shape14.LineColor = System.Drawing.Color.FromArgb(CType(CType(220, Byte), Integer), CType(CType(220, Byte), Integer), CType(CType(220, Byte), Integer))
+        Me.Shape14.Name = "Shape14"
+        Me.Shape14.RoundingRadius = New GrapeCity.ActiveReports.Controls.CornersRadius(CType(9.999999!, Single))
+        Me.Shape14.Top = 0.375!
+        Me.Shape14.Width = 6.3125!
+        '
+        'lblIDLabel
+        '
+        Me.lblIDLabel.Height = 0.2!
+        Me.lblIDLabel.HyperLink = Nothing
+        Me.lblIDLabel.Left = 0.0625!
+        Me.lblIDLabel.Name = "lblIDLabel"
+        Me.lblIDLabel.Style = "text-align: center"
+        Me.lblIDLabel.Text = "ID"
+        Me.lblIDLabel.Top = 0.375!
+        Me.lblIDLabel.Width = 0.75!
+        '
+        'Label8
+        '
+        Me.Label8.Height = 0.2!
+        Me.Label8.HyperLink = Nothing
+        Me.Label8.Left = 0.9375!
+        Me.Label8.Name = "Label8"
+        Me.Label8.Style = ""
+        Me.Label8.Text = "Name"
+        Me.Label8.Top = 0.375!
+        Me.Label8.Width = 2.5625!
+        '
+        'lblActivatedHeader
+        '
+        Me.lblActivatedHeader.Height = 0.2!
+        Me.lblActivatedHeader.HyperLink = Nothing
+        Me.lblActivatedHeader.Left = 4.8125!
+        Me.lblActivatedHeader.Name = "lblActivatedHeader"
+        Me.lblActivatedHeader.Style = "text-align: right"
+        Me.lblActivatedHeader.Text = "Activated"
+        Me.lblActivatedHeader.Top = 0.375!
+        Me.lblActivatedHeader.Width = 0.8125!
+        '
+        'Label9
+        '
+        Me.Label9.Height = 0.2!
+        Me.Label9.HyperLink = Nothing
+        Me.Label9.Left = 3.5!
+        Me.Label9.Name = "Label9"
+        Me.Label9.Style = ""
+        Me.Label9.Text = "User"
+        Me.Label9.Top = 0.375!
+        Me.Label9.Width = 1.3125!
+        '
+        'Label10
+        '
+        Me.Label10.Height = 0.2!
+        Me.Label10.HyperLink = Nothing
+        Me.Label10.Left = 5.75!
+        Me.Label10.Name = "Label10"
+        Me.Label10.Style = "text-align: right"
+        Me.Label10.Text = "Expires"
+        Me.Label10.Top = 0.375!
+        Me.Label10.Width = 0.625!
+        '
+        'Line3
+        '
+        Me.Line3.Height = 0.0!
+        Me.Line3.Left = 0.0625!
+        Me.Line3.LineWeight = 1.0!
+        Me.Line3.Name = "Line3"
+        Me.Line3.Top = 0.375!
+        Me.Line3.Width = 6.3125!
+        Me.Line3.X1 = 0.0625!
+        Me.Line3.X2 = 6.375!
+        Me.Line3.Y1 = 0.375!
+        Me.Line3.Y2 = 0.375!
+        '
+        'Line2
+        '
+        Me.Line2.Height = 0.0!
+        Me.Line2.Left = 0.0625!
+        Me.Line2.LineWeight = 1.0!
+        Me.Line2.Name = "Line2"
+        Me.Line2.Top = 0.5625!
+        Me.Line2.Width = 6.3125!
+        Me.Line2.X1 = 0.0625!
+        Me.Line2.X2 = 6.375!
+        Me.Line2.Y1 = 0.5625!
+        Me.Line2.Y2 = 0.5625!
+        '
+        'lblName
+        '
+        Me.lblName.Height = 0.2!
+        Me.lblName.HyperLink = Nothing
+        Me.lblName.Left = 0.9375!
+        Me.lblName.Name = "lblName"
+        Me.lblName.Style = "white-space: nowrap"
+        Me.lblName.Text = "Name"
+        Me.lblName.Top = 0.0!
+        Me.lblName.Width = 2.5625!
+        '
+        'lblID
+        '
+        Me.lblID.Height = 0.2!
+        Me.lblID.HyperLink = Nothing
+        Me.lblID.Left = 0.0625!
+        Me.lblID.Name = "lblID"
+        Me.lblID.Style = "text-align: right; white-space: nowrap"
+        Me.lblID.Text = "ID"
+        Me.lblID.Top = 0.0!
+        Me.lblID.Width = 0.75!
+        '
+        'lblActivated
+        '
+        Me.lblActivated.Height = 0.2!
+        Me.lblActivated.HyperLink = Nothing
+        Me.lblActivated.Left = 4.875!
+        Me.lblActivated.Name = "lblActivated"
+        Me.lblActivated.Style = "text-align: right; white-space: nowrap"
+        Me.lblActivated.Text = "12/31/2555"
+        Me.lblActivated.Top = 0.0!
+        Me.lblActivated.Width = 0.75!
+        '
+        'lblClosed
+        '
+        Me.lblClosed.Height = 0.2!
+        Me.lblClosed.HyperLink = Nothing
+        Me.lblClosed.Left = 0.8125!
+        Me.lblClosed.Name = "lblClosed"
+        Me.lblClosed.Style = "font-family: Arial; font-size: 9.75pt; font-weight: bold; text-align: center; ver" &
+    "tical-align: bottom; white-space: nowrap; ddo-char-set: 0"
+        Me.lblClosed.Text = "*"
+        Me.lblClosed.Top = 0.0!
+        Me.lblClosed.Width = 0.125!
+        '
+        'lblUser
+        '
+        Me.lblUser.Height = 0.2!
+        Me.lblUser.HyperLink = Nothing
+        Me.lblUser.Left = 3.5!
+        Me.lblUser.Name = "lblUser"
+        Me.lblUser.Style = "white-space: nowrap"
+        Me.lblUser.Text = "User"
+        Me.lblUser.Top = 0.0!
+        Me.lblUser.Width = 1.375!
+        '
+        'lblExpires
+        '
+        Me.lblExpires.Height = 0.2!
+        Me.lblExpires.HyperLink = Nothing
+        Me.lblExpires.Left = 5.625!
+        Me.lblExpires.Name = "lblExpires"
+        Me.lblExpires.Style = "text-align: right; white-space: nowrap"
+        Me.lblExpires.Text = "12/31/2555"
+        Me.lblExpires.Top = 0.0!
+        Me.lblExpires.Width = 0.75!
+        '
+        'lblSiteName
+        '
+        Me.lblSiteName.Height = 0.2!
+        Me.lblSiteName.HyperLink = Nothing
+        Me.lblSiteName.Left = 1.25!
+        Me.lblSiteName.Name = "lblSiteName"
+        Me.lblSiteName.Style = "font-size: 8.25pt; text-align: center"
+        Me.lblSiteName.Text = "Site Name"
+        Me.lblSiteName.Top = 0.0625!
+        Me.lblSiteName.Width = 4.0!
+        '
+        'Line1
+        '
+        Me.Line1.Height = 0.0!
+        Me.Line1.Left = 0.0625!
+        Me.Line1.LineWeight = 1.0!
+        Me.Line1.Name = "Line1"
+        Me.Line1.Top = 0.0625!
+        Me.Line1.Width = 6.3125!
+        Me.Line1.X1 = 0.0625!
+        Me.Line1.X2 = 6.375!
+        Me.Line1.Y1 = 0.0625!
+        Me.Line1.Y2 = 0.0625!
+        '
+        'lblPage
+        '
+        Me.lblPage.Height = 0.2!
+        Me.lblPage.HyperLink = Nothing
+        Me.lblPage.Left = 5.375!
+        Me.lblPage.Name = "lblPage"
+        Me.lblPage.Style = "font-size: 8.25pt; text-align: right"
+        Me.lblPage.Text = "1"
+        Me.lblPage.Top = 0.0625!
+        Me.lblPage.Width = 0.6875!
+        '
+        'txtPageCount
+        '
+        Me.txtPageCount.Height = 0.2!
+        Me.txtPageCount.Left = 6.0625!
+        Me.txtPageCount.Name = "txtPageCount"
+        Me.txtPageCount.Style = "font-size: 8.25pt"
+        Me.txtPageCount.SummaryType = GrapeCity.ActiveReports.SectionReportModel.SummaryType.PageCount
+        Me.txtPageCount.Top = 0.0625!
+        Me.txtPageCount.Width = 0.3125!
+        '
+        'lblPrintDate
+        '
+        Me.lblPrintDate.Height = 0.2!
+        Me.lblPrintDate.HyperLink = Nothing
+        Me.lblPrintDate.Left = 0.0625!
+        Me.lblPrintDate.Name = "lblPrintDate"
+        Me.lblPrintDate.Style = "font-size: 8.25pt; text-align: left"
+        Me.lblPrintDate.Text = "Printed 12/31/2018"
+        Me.lblPrintDate.Top = 0.0625!
+        Me.lblPrintDate.Width = 1.125!
+        '
+        'lblResidentCount
+        '
+        Me.lblResidentCount.Border.TopStyle = GrapeCity.ActiveReports.BorderLineStyle.Solid
+        Me.lblResidentCount.Height = 0.2!
+        Me.lblResidentCount.HyperLink = Nothing
+        Me.lblResidentCount.Left = 0.0625!
+        Me.lblResidentCount.Name = "lblResidentCount"
+        Me.lblResidentCount.Style = "text-align: left"
+        Me.lblResidentCount.Text = "Total"
+        Me.lblResidentCount.Top = 0.0625!
+        Me.lblResidentCount.Width = 6.3125!
+        '
+        'rptRestrictionAssign
+        '
+        Me.MasterReport = False
+        Me.PageSettings.PaperHeight = 11.0!
+        Me.PageSettings.PaperWidth = 8.5!
+        Me.PrintWidth = 6.479167!
+        Me.Sections.Add(Me.ReportHeader)
+        Me.Sections.Add(Me.PageHeader)
+        Me.Sections.Add(Me.Detail)
+        Me.Sections.Add(Me.PageFooter)
+        Me.Sections.Add(Me.ReportFooter)
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule(resources.GetString("$this.StyleSheet"), "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: inherit; font-style: inherit; font-variant: inherit; font-weight: bold; f" &
+            "ont-size: 16pt; font-size-adjust: inherit; font-stretch: inherit", "Heading1", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: Times New Roman; font-style: italic; font-variant: inherit; font-weight: bo" &
+            "ld; font-size: 14pt; font-size-adjust: inherit; font-stretch: inherit", "Heading2", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: inherit; font-style: inherit; font-variant: inherit; font-weight: bold; f" &
+            "ont-size: 13pt; font-size-adjust: inherit; font-stretch: inherit", "Heading3", "Normal"))
+        CType(Me.lblSubTitle, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblTitle, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblTitlePerPage, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblIDLabel, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label8, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblActivatedHeader, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label9, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label10, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblName, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblID, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblActivated, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblClosed, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblUser, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblExpires, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblSiteName, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblPage, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtPageCount, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblPrintDate, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblResidentCount, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).EndInit()
+
+    End Sub
+    Private WithEvents ReportHeader As GrapeCity.ActiveReports.SectionReportModel.ReportHeader
+    Private WithEvents PageHeader As GrapeCity.ActiveReports.SectionReportModel.PageHeader
+    Private WithEvents Detail As GrapeCity.ActiveReports.SectionReportModel.Detail
+    Private WithEvents PageFooter As GrapeCity.ActiveReports.SectionReportModel.PageFooter
+    Private WithEvents ReportFooter As GrapeCity.ActiveReports.SectionReportModel.ReportFooter
+    Private lblSubTitle As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private lblTitle As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private Shape2 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private Shape3 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private Shape4 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private Shape5 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private Shape8 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private Shape11 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private Shape12 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private Shape13 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private Shape1 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private lblTitlePerPage As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private Shape14 As GrapeCity.ActiveReports.SectionReportModel.Shape
+    Private lblIDLabel As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private Label8 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private lblActivatedHeader As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private Label9 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private Label10 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private Line3 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private Line2 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private lblName As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private lblID As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private lblActivated As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private lblClosed As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private lblUser As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private lblExpires As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private lblSiteName As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private Line1 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Private lblPage As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private txtPageCount As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Private lblPrintDate As GrapeCity.ActiveReports.SectionReportModel.Label
+    Private lblResidentCount As GrapeCity.ActiveReports.SectionReportModel.Label
+End Class

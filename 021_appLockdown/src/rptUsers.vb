@@ -1,0 +1,604 @@
+Imports libLockdown
+Imports libLockdown.Globals
+
+
+Public Class rptUsers
+    Inherits GrapeCity.ActiveReports.SectionReport
+    Private _Users As New UserList
+    Private _User As User
+    Private _UserEnumerator As UserList.UsersEnumerator
+
+    Private _NumUsers As Integer
+    Private _iPageNumber As Long = 0
+    Private _sTitle As String = ""
+    Private _sSubTitle As String = ""
+
+    Private WithEvents ReportHeader As GrapeCity.ActiveReports.SectionReportModel.ReportHeader = Nothing
+    Private WithEvents PageHeader As GrapeCity.ActiveReports.SectionReportModel.PageHeader = Nothing
+    Private WithEvents Detail As GrapeCity.ActiveReports.SectionReportModel.Detail = Nothing
+    Private WithEvents PageFooter As GrapeCity.ActiveReports.SectionReportModel.PageFooter = Nothing
+    Private WithEvents ReportFooter As GrapeCity.ActiveReports.SectionReportModel.ReportFooter = Nothing
+    Private lblSubTitle As GrapeCity.ActiveReports.SectionReportModel.Label = Nothing
+    Private lblTitle As GrapeCity.ActiveReports.SectionReportModel.Label = Nothing
+    Private Shape2 As GrapeCity.ActiveReports.SectionReportModel.Shape = Nothing
+    Private Shape3 As GrapeCity.ActiveReports.SectionReportModel.Shape = Nothing
+    Private Shape4 As GrapeCity.ActiveReports.SectionReportModel.Shape = Nothing
+    Private Shape5 As GrapeCity.ActiveReports.SectionReportModel.Shape = Nothing
+    Private Shape8 As GrapeCity.ActiveReports.SectionReportModel.Shape = Nothing
+    Private Shape11 As GrapeCity.ActiveReports.SectionReportModel.Shape = Nothing
+    Private Shape12 As GrapeCity.ActiveReports.SectionReportModel.Shape = Nothing
+    Private Shape13 As GrapeCity.ActiveReports.SectionReportModel.Shape = Nothing
+    Private Shape1 As GrapeCity.ActiveReports.SectionReportModel.Shape = Nothing
+    Private lblTitlePerPage As GrapeCity.ActiveReports.SectionReportModel.Label = Nothing
+    Private Shape14 As GrapeCity.ActiveReports.SectionReportModel.Shape = Nothing
+    Private Label6 As GrapeCity.ActiveReports.SectionReportModel.Label = Nothing
+    Private Label8 As GrapeCity.ActiveReports.SectionReportModel.Label = Nothing
+    Private Line2 As GrapeCity.ActiveReports.SectionReportModel.Line = Nothing
+    Private Line3 As GrapeCity.ActiveReports.SectionReportModel.Line = Nothing
+    Private Label9 As GrapeCity.ActiveReports.SectionReportModel.Label = Nothing
+    Private lblName As GrapeCity.ActiveReports.SectionReportModel.Label = Nothing
+    Private lblID As GrapeCity.ActiveReports.SectionReportModel.Label = Nothing
+    Private lblActive As GrapeCity.ActiveReports.SectionReportModel.Label = Nothing
+    Private lblSiteName As GrapeCity.ActiveReports.SectionReportModel.Label = Nothing
+    Private Line1 As GrapeCity.ActiveReports.SectionReportModel.Line = Nothing
+    Private lblPage As GrapeCity.ActiveReports.SectionReportModel.Label = Nothing
+    Private txtPageCount As GrapeCity.ActiveReports.SectionReportModel.TextBox = Nothing
+    Private lblPrintDate As GrapeCity.ActiveReports.SectionReportModel.Label = Nothing
+    Private lblNumUsers As GrapeCity.ActiveReports.SectionReportModel.Label = Nothing
+
+    Public Property Title() As String
+        Get
+            Return _sTitle
+        End Get
+        Set(value As String)
+            _sTitle = value
+            ' The title also names the generated document.
+            Me.Document.Name = value
+        End Set
+    End Property
+
+    Public Property SubTitle() As String
+        Get
+            Return _sSubTitle
+        End Get
+        Set(value As String)
+            _sSubTitle = value
+        End Set
+    End Property
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    Private Sub InitializeComponent()
+        Dim resources As New System.ComponentModel.ComponentResourceManager(GetType(rptUsers))
+        Me.Detail = New GrapeCity.ActiveReports.SectionReportModel.Detail()
+        Me.ReportHeader = New GrapeCity.ActiveReports.SectionReportModel.ReportHeader()
+        Me.ReportFooter = New GrapeCity.ActiveReports.SectionReportModel.ReportFooter()
+        Me.PageHeader = New GrapeCity.ActiveReports.SectionReportModel.PageHeader()
+        Me.PageFooter = New GrapeCity.ActiveReports.SectionReportModel.PageFooter()
+        Me.lblSubTitle = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.lblTitle = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Shape2 = New GrapeCity.ActiveReports.SectionReportModel.Shape()
+        Me.Shape3 = New GrapeCity.ActiveReports.SectionReportModel.Shape()
+        Me.Shape4 = New GrapeCity.ActiveReports.SectionReportModel.Shape()
+        Me.Shape5 = New GrapeCity.ActiveReports.SectionReportModel.Shape()
+        Me.Shape8 = New GrapeCity.ActiveReports.SectionReportModel.Shape()
+        Me.Shape11 = New GrapeCity.ActiveReports.SectionReportModel.Shape()
+        Me.Shape12 = New GrapeCity.ActiveReports.SectionReportModel.Shape()
+        Me.Shape13 = New GrapeCity.ActiveReports.SectionReportModel.Shape()
+        Me.Shape1 = New GrapeCity.ActiveReports.SectionReportModel.Shape()
+        Me.lblTitlePerPage = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Shape14 = New GrapeCity.ActiveReports.SectionReportModel.Shape()
+        Me.Label6 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label8 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Line2 = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.Line3 = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.Label9 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.lblName = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.lblID = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.lblActive = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.lblSiteName = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Line1 = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.lblPage = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.txtPageCount = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.lblPrintDate = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.lblNumUsers = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        CType(Me.lblSubTitle, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblTitle, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblTitlePerPage, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label6, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label8, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label9, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblName, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblID, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblActive, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblSiteName, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblPage, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtPageCount, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblPrintDate, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblNumUsers, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).BeginInit()
+        '
+        'Detail
+        '
+        Me.Detail.ColumnSpacing = 0.0!
+        Me.Detail.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.lblName, Me.lblID, Me.lblActive})
+        Me.Detail.Height = 0.2291667!
+        Me.Detail.Name = "Detail"
+        '
+        'ReportHeader
+        '
+        Me.ReportHeader.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.lblSubTitle, Me.lblTitle, Me.Shape2, Me.Shape3, Me.Shape4, Me.Shape5, Me.Shape8, Me.Shape11, Me.Shape12, Me.Shape13, Me.Shape1})
+        Me.ReportHeader.Height = 0.8006945!
+        Me.ReportHeader.Name = "ReportHeader"
+        '
+        'ReportFooter
+        '
+        Me.ReportFooter.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.lblNumUsers})
+        Me.ReportFooter.Height = 0.3020833!
+        Me.ReportFooter.Name = "ReportFooter"
+        '
+        'PageHeader
+        '
+        Me.PageHeader.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.lblTitlePerPage, Me.Shape14, Me.Label6, Me.Label8, Me.Line2, Me.Line3, Me.Label9})
+        Me.PageHeader.Height = 0.6041667!
+        Me.PageHeader.Name = "PageHeader"
+        '
+        'PageFooter
+        '
+        Me.PageFooter.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.lblSiteName, Me.Line1, Me.lblPage, Me.txtPageCount, Me.lblPrintDate})
+        Me.PageFooter.Height = 0.2708333!
+        Me.PageFooter.Name = "PageFooter"
+        '
+        'lblSubTitle
+        '
+        Me.lblSubTitle.Height = 0.2!
+        Me.lblSubTitle.HyperLink = Nothing
+        Me.lblSubTitle.Left = 0.5!
+        Me.lblSubTitle.Name = "lblSubTitle"
+        Me.lblSubTitle.Style = "text-align: center"
+        Me.lblSubTitle.Text = "Subtitle"
+        Me.lblSubTitle.Top = 0.5625!
+        Me.lblSubTitle.Visible = False
+        Me.lblSubTitle.Width = 5.5!
+        '
+        'lblTitle
+        '
+        Me.lblTitle.Height = 0.5!
+        Me.lblTitle.HyperLink = Nothing
+        Me.lblTitle.Left = 0.5!
+        Me.lblTitle.Name = "lblTitle"
+        Me.lblTitle.Style = "font-size: 18pt; text-align: center; vertical-align: middle"
+        Me.lblTitle.Text = "Title"
+        Me.lblTitle.Top = 0.0625!
+        Me.lblTitle.Width = 5.5!
+        '
+        'Shape2
+        '
+        Me.Shape2.BackColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape2.Height = 0.075!
+        Me.Shape2.Left = 0.125!
+        Me.Shape2.LineColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape2.Name = "Shape2"
+        Me.Shape2.RoundingRadius = New GrapeCity.ActiveReports.Controls.CornersRadius(9.999999!)
+        Me.Shape2.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.RoundRect
+        Me.Shape2.Top = 0.125!
+        Me.Shape2.Width = 0.0625!
+        '
+        'Shape3
+        '
+        Me.Shape3.BackColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape3.Height = 0.075!
+        Me.Shape3.Left = 0.125!
+        Me.Shape3.LineColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape3.Name = "Shape3"
+        Me.Shape3.RoundingRadius = New GrapeCity.ActiveReports.Controls.CornersRadius(9.999999!)
+        Me.Shape3.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.RoundRect
+        Me.Shape3.Top = 0.25!
+        Me.Shape3.Width = 0.0625!
+        '
+        'Shape4
+        '
+        Me.Shape4.Height = 0.075!
+        Me.Shape4.Left = 0.25!
+        Me.Shape4.LineColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape4.Name = "Shape4"
+        Me.Shape4.RoundingRadius = New GrapeCity.ActiveReports.Controls.CornersRadius(9.999999!)
+        Me.Shape4.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.RoundRect
+        Me.Shape4.Top = 0.25!
+        Me.Shape4.Width = 0.0625!
+        '
+        'Shape5
+        '
+        Me.Shape5.BackColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape5.Height = 0.075!
+        Me.Shape5.Left = 0.125!
+        Me.Shape5.LineColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape5.Name = "Shape5"
+        Me.Shape5.RoundingRadius = New GrapeCity.ActiveReports.Controls.CornersRadius(9.999999!)
+        Me.Shape5.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.RoundRect
+        Me.Shape5.Top = 0.375!
+        Me.Shape5.Width = 0.0625!
+        '
+        'Shape8
+        '
+        Me.Shape8.BackColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape8.Height = 0.075!
+        Me.Shape8.Left = 6.25!
+        Me.Shape8.LineColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape8.Name = "Shape8"
+        Me.Shape8.RoundingRadius = New GrapeCity.ActiveReports.Controls.CornersRadius(9.999999!)
+        Me.Shape8.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.RoundRect
+        Me.Shape8.Top = 0.375!
+        Me.Shape8.Width = 0.075!
+        '
+        'Shape11
+        '
+        Me.Shape11.BackColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape11.Height = 0.075!
+        Me.Shape11.Left = 6.25!
+        Me.Shape11.LineColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape11.Name = "Shape11"
+        Me.Shape11.RoundingRadius = New GrapeCity.ActiveReports.Controls.CornersRadius(9.999999!)
+        Me.Shape11.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.RoundRect
+        Me.Shape11.Top = 0.25!
+        Me.Shape11.Width = 0.0625!
+        '
+        'Shape12
+        '
+        Me.Shape12.Height = 0.075!
+        Me.Shape12.Left = 6.125!
+        Me.Shape12.LineColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape12.Name = "Shape12"
+        Me.Shape12.RoundingRadius = New GrapeCity.ActiveReports.Controls.CornersRadius(9.999999!)
+        Me.Shape12.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.RoundRect
+        Me.Shape12.Top = 0.25!
+        Me.Shape12.Width = 0.0625!
+        '
+        'Shape13
+        '
+        Me.Shape13.BackColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape13.Height = 0.075!
+        Me.Shape13.Left = 6.25!
+        Me.Shape13.LineColor = System.Drawing.Color.FromArgb(CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer), CType(CType(105, Byte), Integer))
+        Me.Shape13.Name = "Shape13"
+        Me.Shape13.RoundingRadius = New GrapeCity.ActiveReports.Controls.CornersRadius(9.999999!)
+        Me.Shape13.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.RoundRect
+        Me.Shape13.Top = 0.125!
+        Me.Shape13.Width = 0.0625!
+        '
+        'Shape1
+        '
+        Me.Shape1.Height = 0.5!
+        Me.Shape1.Left = 0.0625!
+        Me.Shape1.Name = "Shape1"
+        Me.Shape1.RoundingRadius = New GrapeCity.ActiveReports.Controls.CornersRadius(9.999999!)
+        Me.Shape1.Style = GrapeCity.ActiveReports.SectionReportModel.ShapeType.RoundRect
+        Me.Shape1.Top = 0.0625!
+        Me.Shape1.Width = 6.3125!
+        '
+        'lblTitlePerPage
+        '
+        Me.lblTitlePerPage.Height = 0.25!
+        Me.lblTitlePerPage.HyperLink = Nothing
+        Me.lblTitlePerPage.Left = 0.5!
+        Me.lblTitlePerPage.Name = "lblTitlePerPage"
+        Me.lblTitlePerPage.Style = "font-size: 14.25pt; text-align: center"
+        Me.lblTitlePerPage.Text = "Title"
+        Me.lblTitlePerPage.Top = 0.0!
+        Me.lblTitlePerPage.Visible = False
+        Me.lblTitlePerPage.Width = 5.5!
+        '
+        'Shape14
+        '
+        Me.Shape14.BackColor = System.Drawing.Color.FromArgb(CType(CType(245, Byte), Integer), CType(CType(245, Byte), Integer), CType(CType(245, Byte), Integer))
+        Me.Shape14.Height = 0.1875!
+        Me.Shape14.Left = 0.0625!
+        Me.Shape14.LineColor = System.Drawing.Color.FromArgb(CType(CType(220, Byte), Integer), CType(CType(220, Byte), Integer), CType(CType(220, Byte), Integer))
+        Me.Shape14.Name = "Shape14"
+        Me.Shape14.RoundingRadius = New GrapeCity.ActiveReports.Controls.CornersRadius(9.999999!)
+        Me.Shape14.Top = 0.375!
+        Me.Shape14.Width = 6.3125!
+        '
+        'Label6
+        '
+        Me.Label6.Height = 0.2!
+        Me.Label6.HyperLink = Nothing
+        Me.Label6.Left = 0.125!
+        Me.Label6.Name = "Label6"
+        Me.Label6.Style = "text-align: right"
+        Me.Label6.Text = "User Name"
+        Me.Label6.Top = 0.375!
+        Me.Label6.Width = 1.5625!
+        '
+        'Label8
+        '
+        Me.Label8.Height = 0.2!
+        Me.Label8.HyperLink = Nothing
+        Me.Label8.Left = 1.8125!
+        Me.Label8.Name = "Label8"
+        Me.Label8.Style = ""
+        Me.Label8.Text = "Name"
+        Me.Label8.Top = 0.375!
+        Me.Label8.Width = 3.5!
+        '
+        'Line2
+        '
+        Me.Line2.Height = 0.0!
+        Me.Line2.Left = 0.0625!
+        Me.Line2.LineWeight = 1.0!
+        Me.Line2.Name = "Line2"
+        Me.Line2.Top = 0.5625!
+        Me.Line2.Width = 6.3125!
+        Me.Line2.X1 = 0.0625!
+        Me.Line2.X2 = 6.375!
+        Me.Line2.Y1 = 0.5625!
+        Me.Line2.Y2 = 0.5625!
+        '
+        'Line3
+        '
+        Me.Line3.Height = 0.0!
+        Me.Line3.Left = 0.0625!
+        Me.Line3.LineWeight = 1.0!
+        Me.Line3.Name = "Line3"
+        Me.Line3.Top = 0.375!
+        Me.Line3.Width = 6.3125!
+        Me.Line3.X1 = 0.0625!
+        Me.Line3.X2 = 6.375!
+        Me.Line3.Y1 = 0.375!
+        Me.Line3.Y2 = 0.375!
+        '
+        'Label9
+        '
+        Me.Label9.Height = 0.2!
+        Me.Label9.HyperLink = Nothing
+        Me.Label9.Left = 5.5625!
+        Me.Label9.Name = "Label9"
+        Me.Label9.Style = "text-align: right"
+        Me.Label9.Text = "Status"
+        Me.Label9.Top = 0.375!
+        Me.Label9.Width = 0.8125!
+        '
+        'lblName
+        '
+        Me.lblName.Height = 0.2!
+        Me.lblName.HyperLink = Nothing
+        Me.lblName.Left = 1.8125!
+        Me.lblName.Name = "lblName"
+        Me.lblName.Style = "vertical-align: top; white-space: nowrap"
+        Me.lblName.Text = "Name"
+        Me.lblName.Top = 0.0!
+        Me.lblName.Width = 3.5!
+        '
+        'lblID
+        '
+        Me.lblID.Height = 0.2!
+        Me.lblID.HyperLink = Nothing
+        Me.lblID.Left = 0.0625!
+        Me.lblID.Name = "lblID"
+        Me.lblID.Style = "text-align: right; vertical-align: top; white-space: nowrap"
+        Me.lblID.Text = "12345678901234567890"
+        Me.lblID.Top = 0.0!
+        Me.lblID.Width = 1.625!
+        '
+        'lblActive
+        '
+        Me.lblActive.Height = 0.2!
+        Me.lblActive.HyperLink = Nothing
+        Me.lblActive.Left = 5.5625!
+        Me.lblActive.Name = "lblActive"
+        Me.lblActive.Style = "text-align: right; vertical-align: top; white-space: nowrap"
+        Me.lblActive.Text = "Active"
+        Me.lblActive.Top = 0.0!
+        Me.lblActive.Width = 0.8125!
+        '
+        'lblSiteName
+        '
+        Me.lblSiteName.Height = 0.2!
+        Me.lblSiteName.HyperLink = Nothing
+        Me.lblSiteName.Left = 1.25!
+        Me.lblSiteName.Name = "lblSiteName"
+        Me.lblSiteName.Style = "font-size: 8.25pt; text-align: center"
+        Me.lblSiteName.Text = "Site Name"
+        Me.lblSiteName.Top = 0.0625!
+        Me.lblSiteName.Width = 4.0!
+        '
+        'Line1
+        '
+        Me.Line1.Height = 0.0!
+        Me.Line1.Left = 0.0625!
+        Me.Line1.LineWeight = 1.0!
+        Me.Line1.Name = "Line1"
+        Me.Line1.Top = 0.0625!
+        Me.Line1.Width = 6.3125!
+        Me.Line1.X1 = 0.0625!
+        Me.Line1.X2 = 6.375!
+        Me.Line1.Y1 = 0.0625!
+        Me.Line1.Y2 = 0.0625!
+        '
+        'lblPage
+        '
+        Me.lblPage.Height = 0.2!
+        Me.lblPage.HyperLink = Nothing
+        Me.lblPage.Left = 5.375!
+        Me.lblPage.Name = "lblPage"
+        Me.lblPage.Style = "font-size: 8.25pt; text-align: right"
+        Me.lblPage.Text = "1"
+        Me.lblPage.Top = 0.0625!
+        Me.lblPage.Width = 0.6875!
+        '
+        'txtPageCount
+        '
+        Me.txtPageCount.Height = 0.2!
+        Me.txtPageCount.Left = 6.0625!
+        Me.txtPageCount.Name = "txtPageCount"
+        Me.txtPageCount.Style = "font-size: 8.25pt"
+        Me.txtPageCount.SummaryType = GrapeCity.ActiveReports.SectionReportModel.SummaryType.PageCount
+        Me.txtPageCount.Top = 0.0625!
+        Me.txtPageCount.Width = 0.3125!
+        '
+        'lblPrintDate
+        '
+        Me.lblPrintDate.Height = 0.2!
+        Me.lblPrintDate.HyperLink = Nothing
+        Me.lblPrintDate.Left = 0.0625!
+        Me.lblPrintDate.Name = "lblPrintDate"
+        Me.lblPrintDate.Style = "font-size: 8.25pt; text-align: left"
+        Me.lblPrintDate.Text = "Printed 12/31/2018"
+        Me.lblPrintDate.Top = 0.0625!
+        Me.lblPrintDate.Width = 1.125!
+        '
+        'lblNumUsers
+        '
+        Me.lblNumUsers.Border.TopStyle = GrapeCity.ActiveReports.BorderLineStyle.Double
+        Me.lblNumUsers.Height = 0.2!
+        Me.lblNumUsers.HyperLink = Nothing
+        Me.lblNumUsers.Left = 0.0625!
+        Me.lblNumUsers.Name = "lblNumUsers"
+        Me.lblNumUsers.Style = "text-align: center"
+        Me.lblNumUsers.Text = "200 Users"
+        Me.lblNumUsers.Top = 0.0625!
+        Me.lblNumUsers.Width = 6.3125!
+        '
+        'rptUsers
+        '
+        Me.MasterReport = False
+        Me.PageSettings.PaperHeight = 11.0!
+        Me.PageSettings.PaperWidth = 8.5!
+        Me.PrintWidth = 6.479167!
+        Me.Sections.Add(Me.ReportHeader)
+        Me.Sections.Add(Me.PageHeader)
+        Me.Sections.Add(Me.Detail)
+        Me.Sections.Add(Me.PageFooter)
+        Me.Sections.Add(Me.ReportFooter)
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule(resources.GetString("$this.StyleSheet"), "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: inherit; font-style: inherit; font-variant: inherit; font-weight: bold; " &
+                    "font-size: 16pt; font-size-adjust: inherit; font-stretch: inherit", "Heading1", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: Times New Roman; font-style: italic; font-variant: inherit; font-weight: b" &
+                    "old; font-size: 14pt; font-size-adjust: inherit; font-stretch: inherit", "Heading2", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: inherit; font-style: inherit; font-variant: inherit; font-weight: bold; " &
+                    "font-size: 13pt; font-size-adjust: inherit; font-stretch: inherit", "Heading3", "Normal"))
+        CType(Me.lblSubTitle, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblTitle, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblTitlePerPage, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label6, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label8, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label9, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblName, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblID, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblActive, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblSiteName, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblPage, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtPageCount, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblPrintDate, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblNumUsers, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).EndInit()
+
+    End Sub
+
+    Private Sub PageFooter_Format(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PageFooter.Format
+        'First thing we need to do is increment the page number for the report.
+        _iPageNumber += 1
+        ReportFooterSettings(lblSiteName)
+        'Set the appropriate page field content.
+        lblPage.Text = "Page " & _iPageNumber & " of "
+
+        'Set the appropriate date field content.
+        lblPrintDate.Text = "Printed " & Date.Today.ToShortDateString
+    End Sub
+
+    Private Sub rptTransactions_ReportStart(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.ReportStart
+        ' Both counters are reset here, so each run starts at page 1 with no users counted.
+        _NumUsers = 0
+
+        'Set the current page number to zero. It will be incremented to one as soon as the first page footer is processed.
+        _iPageNumber = 0
+
+        'Call our format subs for the appropriate sections.
+        FormatHeader(ReportHeader)
+        FormatPageFooter(PageFooter)
+        FormatPageHeader(PageHeader)
+    End Sub
+
+    Private Sub PageHeader_Format(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PageHeader.Format
+        lblTitlePerPage.Text = _sTitle
+
+        ' The page number is raised only in the page footer, so while the first page's header is
+        ' formatted it is still 0. The first page always shows the header, and later pages follow
+        ' the user option.
+        If _iPageNumber = 0 Then
+            Me.PageHeader.Visible = True
+        Else
+            Me.PageHeader.Visible = GlobalSettings.UserOptions.ShowReportHeaderFooter()
+        End If
+
+        ' The per-page title appears only from the second page on, because the report header
+        ' already shows the title on page one.
+        If _iPageNumber > 0 Then lblTitlePerPage.Visible = True
+    End Sub
+
+    Private Sub ReportHeader_Format(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReportHeader.Format
+        'Set the overall report title.
+        lblTitle.Text = _sTitle
+
+        'Set the detail report subtitle, show label if there is one, hide it if there isn't.
+        If _sSubTitle.Length > 0 Then
+            lblSubTitle.Text = _sSubTitle
+            lblSubTitle.Visible = True
+        Else
+            lblSubTitle.Visible = False
+        End If
+    End Sub
+
+    Public Property Users() As UserList
+        Get
+            Return _Users
+        End Get
+        Set(value As UserList)
+            _Users = value
+            ' Assigning a new list restarts enumeration at its first user.
+            _UserEnumerator = _Users.GetEnumerator
+        End Set
+    End Property
+
+    Private Sub Detail_Format(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Detail.Format
+        ' A row is counted only when a user is current, so _NumUsers always equals the number of
+        ' detail rows printed.
+        If _User Is Nothing = False Then
+
+            lblID.Text = _User.UserName
+            lblName.Text = _User.DisplayName
+
+            'Set the active label.
+            If _User.IsActive Then
+                lblActive.Text = "Active"
+            Else
+                lblActive.Text = "Inactive"
+            End If
+            _NumUsers += 1
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Rows come only from the enumerator built in the Users setter, so Users must be assigned
+    ''' before the report runs. Each successful MoveNext yields one detail row, and EOF ends the
+    ''' data.
+    ''' </summary>
+    Private Sub rptTransactions_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs) Handles Me.FetchData
+        If _UserEnumerator.MoveNext() = True Then
+            eArgs.EOF = False
+            _User = _UserEnumerator.Current
+        Else
+            eArgs.EOF = True
+            ' Clearing the current user stops Detail_Format from printing or counting the last
+            ' user a second time.
+            _User = Nothing
+        End If
+    End Sub
+    Private Sub ReportFooter_Format(sender As Object, e As EventArgs) Handles ReportFooter.Format
+        ' The total is gathered during Detail_Format. For example, three rows give "3 User(s)",
+        ' and an empty list gives "0 User(s)".
+        lblNumUsers.Text = _NumUsers.ToString & " User(s)"
+    End Sub
+End Class

@@ -1,0 +1,49 @@
+Partial Class ucInmate
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents RestrictionAssignments As libLockdown.RestrictionAssignmentList
+    Friend WithEvents cmbRestrictions As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel7 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents nmManualAssignDays As ucIntegerEdit
+    Friend WithEvents UltraLabel4 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents gridRestrictions As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents cmdAssignRestriction As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdDeleteRestriction As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lblPrivilegeLevel As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents nmPrivilegeLevel As ucIntegerEdit
+    Friend WithEvents cmbEthnic As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents lblEthnic As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents meBirthdate As Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit
+    Friend WithEvents UltraTabPageControl5 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UcOrderList1 As ucOrderList
+    Friend WithEvents ucDuplicateList As ucResidentList
+    Friend WithEvents UltraTabPageControl7 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraLabel8 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmdNewPayment As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents gridPayments As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents lblDoubleClick As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmdDisablePayment As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents picActive As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Friend WithEvents picInactive As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Friend WithEvents UnpaidBills As libLockdown.TransactionList
+    Friend WithEvents gridDebt As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents UltraLabel9 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents picSearch As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Friend WithEvents txtZIP As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtState As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtCity As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblAddress As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtAddress As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents chkSavings As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents lblPayForStay As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmbPayForStay As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents picPerDiemEdit As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Friend WithEvents lblBookIn As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents meBookIn As Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit
+    Friend WithEvents txtID As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblResetPhonePassword As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblNewAutoID As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraTabPageControl8 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraLabel10 As Infragistics.Win.Misc.UltraLabel
+End Class

@@ -1,0 +1,50 @@
+Partial Class ucInmate
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents UltraTabControl1 As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage1 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl2 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents lblSSN As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblLocation1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtSurname As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtLastName As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtMiddleName As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblFirstName As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtFirstName As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraTabPageControl3 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents EPWarning As System.Windows.Forms.ErrorProvider
+    Friend WithEvents ucInmate_Fill_Panel As System.Windows.Forms.Panel
+    Friend WithEvents EPError As System.Windows.Forms.ErrorProvider
+    Friend WithEvents UcInmateStatus1 As appLockdown.ucInmateStatus
+    Friend WithEvents UcAccountFind1 As appLockdown.ucAccountFind
+    Friend WithEvents lblGender As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtGender As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents cmdHelp As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents CmdClose As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdSave As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lblAddNewInmate As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtIntakeComment As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblIntakeComment As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblIntakeMoney As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraTabPageControl1 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl4 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents txtComment As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblComment As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents nmIntakeAmount As appLockdown.ucIntegerEdit
+    Friend WithEvents UcTransactionList1 As appLockdown.ucTransactionList
+    Friend WithEvents lblID As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents nmID As appLockdown.ucIntegerEdit
+    Friend WithEvents lblIDDisplay As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblBirthdate As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraTabPageControl6 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents lblAllDates As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel3 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents dtEndDate As Infragistics.Win.UltraWinSchedule.UltraCalendarCombo
+    Friend WithEvents dtStartDate As Infragistics.Win.UltraWinSchedule.UltraCalendarCombo
+    Friend WithEvents UltraLabel5 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblHide As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents picClose As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Friend WithEvents picEditID As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Friend WithEvents chkAdmitKit As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+End Class

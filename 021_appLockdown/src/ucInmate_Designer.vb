@@ -1,0 +1,4 @@
+Partial Class ucInmate
+    Inherits System.Windows.Forms.UserControl
+
+End Class

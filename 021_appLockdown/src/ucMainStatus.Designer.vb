@@ -1,0 +1,60 @@
+Partial Class ucMainStatus
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents UltraLabel3 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents linkInventory As System.Windows.Forms.LinkLabel
+    Friend WithEvents linkPayInvoice As System.Windows.Forms.LinkLabel
+    Friend WithEvents linkOrder As System.Windows.Forms.LinkLabel
+    Friend WithEvents linkCheckbook As System.Windows.Forms.LinkLabel
+    Friend WithEvents linkCashDrawer As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblCashDrawer As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents timStatus As System.Windows.Forms.Timer
+    Friend WithEvents picBackground As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Friend WithEvents picWatermark As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Friend WithEvents lblStatusCenter1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblStatusCenter2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents picTraining As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Friend WithEvents lblTrainingLabel As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblTrainingBox As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Fill_Panel As System.Windows.Forms.Panel
+    Friend WithEvents lblCloseInvoices As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents linkCloseInvoices As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblImportResidents As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblProcessHandheldOrders As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lnkProcessHandheldOrders As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblBackupProblem As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents linkBackupNow As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblBondOuts As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmbBondOuts As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents timMinuteStatus As System.Windows.Forms.Timer
+    Friend WithEvents lblRemoveFromList As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblProcessOrders As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lnkProcessOrders As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblServerDateMismatch As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblCashDrawerError As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblBankAccountError As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblContactAdmin As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lnkChangeFacility As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnkSettlements As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblSettlements As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblSavingsCashDrawer As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents linkSavingsCashDrawer As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblCommissaryErrorDetails As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblCommissaryErrorClear As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblCommissaryError As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lnkBondingInterfaceClear As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnkBondingInterfaceDetails As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblBondingInterfaceError As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblBondingCashDrawer As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents linkBondingDrawer As System.Windows.Forms.LinkLabel
+    Friend WithEvents linkWorkReleaseDrawer As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblWorkReleaseCashDrawer As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblACHImportProblem As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lnkACHImportDetails As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnkACHImportClear As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnkInventoryImportClear As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnkInventoryImportDetails As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblInventoryImportProblem As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblCollectCommissaryPostingError As Infragistics.Win.Misc.UltraLabel
+
+End Class

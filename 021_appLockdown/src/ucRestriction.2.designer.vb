@@ -1,0 +1,53 @@
+Partial Class ucRestriction
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents chkWednesday As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkThursday As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkFriday As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkSaturday As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkSunday As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents UltraTabPageControl8 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents gridRestrictionFunds As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents FinancialEntityList1 As libLockdown.FinancialEntityList
+    Friend WithEvents cmbPricelist As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents lblPricelist As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Timer1 As Timers.Timer
+    Friend WithEvents lblSiteCustomer As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmbSiteCustomer As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraTabPageControl9 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents chkNoMoneyReceipts As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents UltraLabel8 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents chkAPSunday As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkAPSaturday As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkAPFriday As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkAPThursday As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkAPWednesday As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkAPTuesday As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkAPMonday As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkAutoPost As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkTransactionalRestriction As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents UltraLabel9 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblBankAccount As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmbBankAccount As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraLabel10 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmbSavingsAccount As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents chkIsOverridable As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkOnlyPostItemsWithin As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents lblAutoBillingFund As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmbAutoBillingFund As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents UltraLabel12 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents nmAutoBillingRate As ucIntegerEdit
+    Friend WithEvents lblAutoBillingRate As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmbAutobillingFrequency As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents txtAutoBillingComment As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents gridPropertyGroups As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents udsPropertyTotals As Infragistics.Win.UltraWinDataSource.UltraDataSource
+    Friend WithEvents gridPropertyTotals As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents UltraTabPageControl10 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents lblImportProductLimits As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents chkNoWebOrders As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkRemoveOnRelease As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkNoVideoCommunication As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkNoEmailCommunication As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents lblIndigentEmailStatus As Infragistics.Win.Misc.UltraLabel
+End Class
