@@ -7,10 +7,6 @@ export MONO_IOMAP=all
 dotnet build Lockdown.sln -nologo -v:q -clp:NoSummary -m:4 || { echo "0 passed, 1 failed"; exit 1; }
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe 2>/dev/null | head -1)
 passed=0; failed=0; rc=0
-started=""
-if [ -f stubs/SqlServer/start.sh ]; then
-  bash stubs/SqlServer/start.sh && started=yes
-fi
 for dll in tests/*/bin/Debug/*.Tests.dll; do
   [ -f "$dll" ] || continue
   out=$(mktemp)
@@ -22,7 +18,6 @@ for dll in tests/*/bin/Debug/*.Tests.dll; do
   passed=$((passed + t - f - s)); failed=$((failed + f + e))
   rm -f "$out"
 done
-[ -n "$started" ] && bash stubs/SqlServer/start.sh --stop >/dev/null 2>&1
 [ "$failed" -gt 0 ] && rc=1
 [ "$passed" -eq 0 ] && rc=1
 echo "$passed passed, $failed failed"
