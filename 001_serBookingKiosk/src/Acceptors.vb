@@ -658,7 +658,7 @@ Public Class Acceptors
                         _Log.AddEntry(libBookingKiosk.BookingLog.LogSource.AcceptorLog, "Finish = true")
                     Else
                         StopWait += 1
-                        If _BillAcceptor.AcceptorResponse.Status(libBookingKiosk.MEIBillAcceptor.MEIStatusDecoder.MEI_Status_Type.EnabledStacking) Then
+                        If _BillAcceptor.AcceptorResponse.Status(libBookingKiosk.MEIBillAcceptor.MEIStatusDecoder.MEI_Status_Type.MARS_STACKING) Then
                             StopWait = 0
                             Timeout = False
                         End If
@@ -670,10 +670,10 @@ Public Class Acceptors
                     ' again.
                     If _BillAcceptor.Timeouts > 24 Or _
                       (_BillAcceptor.Timeouts = 0 And _
-                      _BillAcceptor.AcceptorResponse.Status(libBookingKiosk.MEIBillAcceptor.MEIStatusDecoder.MEI_Status_Type.EnabledStacking) = False And _
-                      _BillAcceptor.AcceptorResponse.Status(libBookingKiosk.MEIBillAcceptor.MEIStatusDecoder.MEI_Status_Type.PowerUpBillStacked) = False And _
-                      (_BillAcceptor.AcceptorResponse.Status(libBookingKiosk.MEIBillAcceptor.MEIStatusDecoder.MEI_Status_Type.EnabledIdlingMode) Or _
-                      _BillAcceptor.AcceptorResponse.Status(libBookingKiosk.MEIBillAcceptor.MEIStatusDecoder.MEI_Status_Type.EnabledReturningBill))) Then
+                      _BillAcceptor.AcceptorResponse.Status(libBookingKiosk.MEIBillAcceptor.MEIStatusDecoder.MEI_Status_Type.MARS_STACKING) = False And _
+                      _BillAcceptor.AcceptorResponse.Status(libBookingKiosk.MEIBillAcceptor.MEIStatusDecoder.MEI_Status_Type.MARS_STACKED) = False And _
+                      (_BillAcceptor.AcceptorResponse.Status(libBookingKiosk.MEIBillAcceptor.MEIStatusDecoder.MEI_Status_Type.MARS_IDLING) Or _
+                      _BillAcceptor.AcceptorResponse.Status(libBookingKiosk.MEIBillAcceptor.MEIStatusDecoder.MEI_Status_Type.MARS_RETURNING))) Then
                         Try
                             _Log.AddEntry(libBookingKiosk.BookingLog.LogSource.AcceptorLog, "BillAcceptorStoping = False")
                             _BillAcceptor.Enable = False
@@ -684,7 +684,7 @@ Public Class Acceptors
 
                         End Try
                     Else
-                        _Log.AddEntry(libBookingKiosk.BookingLog.LogSource.AcceptorLog, "Can't stop bill acceptor:::Timeouts: " & _BillAcceptor.Timeouts.ToString & " : STACKING = " & _BillAcceptor.AcceptorResponse.Status(libBookingKiosk.MEIBillAcceptor.MEIStatusDecoder.MEI_Status_Type.EnabledStacking).ToString & " : STACKED = " & _BillAcceptor.AcceptorResponse.Status(libBookingKiosk.MEIBillAcceptor.MEIStatusDecoder.MEI_Status_Type.PowerUpBillStacked).ToString & " : IDLING = " & _BillAcceptor.AcceptorResponse.Status(libBookingKiosk.MEIBillAcceptor.MEIStatusDecoder.MEI_Status_Type.EnabledIdlingMode).ToString & " : RETURNING = " & _BillAcceptor.AcceptorResponse.Status(libBookingKiosk.MEIBillAcceptor.MEIStatusDecoder.MEI_Status_Type.EnabledReturningBill).ToString)
+                        _Log.AddEntry(libBookingKiosk.BookingLog.LogSource.AcceptorLog, "Can't stop bill acceptor:::Timeouts: " & _BillAcceptor.Timeouts.ToString & " : STACKING = " & _BillAcceptor.AcceptorResponse.Status(libBookingKiosk.MEIBillAcceptor.MEIStatusDecoder.MEI_Status_Type.MARS_STACKING).ToString & " : STACKED = " & _BillAcceptor.AcceptorResponse.Status(libBookingKiosk.MEIBillAcceptor.MEIStatusDecoder.MEI_Status_Type.MARS_STACKED).ToString & " : IDLING = " & _BillAcceptor.AcceptorResponse.Status(libBookingKiosk.MEIBillAcceptor.MEIStatusDecoder.MEI_Status_Type.MARS_IDLING).ToString & " : RETURNING = " & _BillAcceptor.AcceptorResponse.Status(libBookingKiosk.MEIBillAcceptor.MEIStatusDecoder.MEI_Status_Type.MARS_RETURNING).ToString)
                     End If
 
                 End If
@@ -880,15 +880,15 @@ Public Class Acceptors
 
             _Log.AddEntry(libBookingKiosk.BookingLog.LogSource.AcceptorLog, m_strProcedureName & Denomination.ToString)
             Select Case Denomination
-                Case libBookingKiosk.clHw200Coin.CoinDenominationsEnum.CentsOne
+                Case libBookingKiosk.clHw200Coin.CoinDenominationsEnum.OneCent
                     Amount = DepositAmountEnum.OneCent
-                Case libBookingKiosk.clHw200Coin.CoinDenominationsEnum.CentsFive
+                Case libBookingKiosk.clHw200Coin.CoinDenominationsEnum.FiveCent
                     Amount = DepositAmountEnum.FiveCent
-                Case libBookingKiosk.clHw200Coin.CoinDenominationsEnum.CentsTen
+                Case libBookingKiosk.clHw200Coin.CoinDenominationsEnum.TenCent
                     Amount = DepositAmountEnum.TenCent
-                Case libBookingKiosk.clHw200Coin.CoinDenominationsEnum.CentsTwentyFive
+                Case libBookingKiosk.clHw200Coin.CoinDenominationsEnum.TwentyFiveCent
                     Amount = DepositAmountEnum.TwentyFiveCent
-                Case libBookingKiosk.clHw200Coin.CoinDenominationsEnum.DollarOne
+                Case libBookingKiosk.clHw200Coin.CoinDenominationsEnum.HundredCent
                     Amount = DepositAmountEnum.HundredCent
                 Case Else
                     Reject = True
@@ -919,22 +919,22 @@ Public Class Acceptors
 
             _Log.AddEntry(libBookingKiosk.BookingLog.LogSource.AcceptorLog, m_strProcedureName & Denomination.ToString)
             Select Case Denomination
-                Case libBookingKiosk.hii.CoinDenominationsEnum.CentsOne
+                Case libBookingKiosk.hii.CoinDenominationsEnum.OneCent
                     Amount = DepositAmountEnum.OneCent
 
-                Case libBookingKiosk.hii.CoinDenominationsEnum.CentsFive
+                Case libBookingKiosk.hii.CoinDenominationsEnum.FiveCent
                     Amount = DepositAmountEnum.FiveCent
 
-                Case libBookingKiosk.hii.CoinDenominationsEnum.CentsTen
+                Case libBookingKiosk.hii.CoinDenominationsEnum.TenCent
                     Amount = DepositAmountEnum.TenCent
 
-                Case libBookingKiosk.hii.CoinDenominationsEnum.CentsTwentyFive
+                Case libBookingKiosk.hii.CoinDenominationsEnum.TwentyFiveCent
                     Amount = DepositAmountEnum.TwentyFiveCent
 
-                Case libBookingKiosk.hii.CoinDenominationsEnum.CentsFifty
+                Case libBookingKiosk.hii.CoinDenominationsEnum.FiftyCent
                     Amount = DepositAmountEnum.FiftyCent
 
-                Case libBookingKiosk.hii.CoinDenominationsEnum.DollarOne
+                Case libBookingKiosk.hii.CoinDenominationsEnum.HundredCent
                     Amount = DepositAmountEnum.HundredCent
 
                 Case Else
@@ -979,22 +979,22 @@ Public Class Acceptors
             _LastEventCount = EventCount
             _LastCoinNumber = CoinNumber
             Select Case Denomination
-                Case libBookingKiosk.clCCTData.CCTMEICoins.CentsOne
+                Case libBookingKiosk.clCCTData.CCTMEICoins.OneCent
                     Amount = DepositAmountEnum.OneCent
 
-                Case libBookingKiosk.clCCTData.CCTMEICoins.CentsFive
+                Case libBookingKiosk.clCCTData.CCTMEICoins.FiveCent
                     Amount = DepositAmountEnum.FiveCent
 
-                Case libBookingKiosk.clCCTData.CCTMEICoins.CentsTen
+                Case libBookingKiosk.clCCTData.CCTMEICoins.TenCent
                     Amount = DepositAmountEnum.TenCent
 
-                Case libBookingKiosk.clCCTData.CCTMEICoins.CentsTwentyFive
+                Case libBookingKiosk.clCCTData.CCTMEICoins.TwentyFiveCent
                     Amount = DepositAmountEnum.TwentyFiveCent
 
-                Case libBookingKiosk.clCCTData.CCTMEICoins.CentsFifty
+                Case libBookingKiosk.clCCTData.CCTMEICoins.FiftyCent
                     Amount = DepositAmountEnum.FiftyCent
 
-                Case libBookingKiosk.clCCTData.CCTMEICoins.DollarOne
+                Case libBookingKiosk.clCCTData.CCTMEICoins.HundredCent
                     Amount = DepositAmountEnum.HundredCent
 
                 Case Else
@@ -1041,7 +1041,7 @@ Public Class Acceptors
                 _Log.AddEntry(libBookingKiosk.BookingLog.LogSource.AcceptorLog, "BillAcceptorStacked: " & Denomination.ToString)
                 _LastDepositBill = Denomination
                 Select Case Denomination
-                    Case libBookingKiosk.MEIBillAcceptor.MEI_Denominations.DollarOne
+                    Case libBookingKiosk.MEIBillAcceptor.MEI_Denominations.MARS_1_DOLLAR
                         ' The running total in cents is raised before the journal write. It still
                         ' counts toward the cap even if a later step in this handler fails.
                         _TotalTransaction += 100
@@ -1049,37 +1049,37 @@ Public Class Acceptors
                         Reject = False
 
 
-                    Case libBookingKiosk.MEIBillAcceptor.MEI_Denominations.DollarTwo
+                    Case libBookingKiosk.MEIBillAcceptor.MEI_Denominations.MARS_2_DOLLARS
                         _TotalTransaction += 200
                         Amount = DepositAmountEnum.TwoDollar
                         Reject = False
 
 
-                    Case libBookingKiosk.MEIBillAcceptor.MEI_Denominations.DollarFive
+                    Case libBookingKiosk.MEIBillAcceptor.MEI_Denominations.MARS_5_DOLLARS
                         _TotalTransaction += 500
                         Amount = DepositAmountEnum.FiveDollar
                         Reject = False
 
 
-                    Case libBookingKiosk.MEIBillAcceptor.MEI_Denominations.DollarTen
+                    Case libBookingKiosk.MEIBillAcceptor.MEI_Denominations.MARS_10_DOLLARS
                         _TotalTransaction += 1000
                         Amount = DepositAmountEnum.TenDollar
                         Reject = False
 
 
-                    Case libBookingKiosk.MEIBillAcceptor.MEI_Denominations.DollarTwenty
+                    Case libBookingKiosk.MEIBillAcceptor.MEI_Denominations.MARS_20_DOLLARS
                         _TotalTransaction += 2000
                         Amount = DepositAmountEnum.TwentyDollar
                         Reject = False
 
 
-                    Case libBookingKiosk.MEIBillAcceptor.MEI_Denominations.DollarFifty
+                    Case libBookingKiosk.MEIBillAcceptor.MEI_Denominations.MARS_50_DOLLARS
                         _TotalTransaction += 5000
                         Amount = DepositAmountEnum.FiftyDollar
                         Reject = False
 
 
-                    Case libBookingKiosk.MEIBillAcceptor.MEI_Denominations.DollarOneHundred
+                    Case libBookingKiosk.MEIBillAcceptor.MEI_Denominations.MARS_100_DOLLARS
                         _TotalTransaction += 10000
                         Amount = DepositAmountEnum.HundredDollar
                         Reject = False
@@ -1196,19 +1196,19 @@ Public Class Acceptors
             _LastEventCount = EventCount
             _LastCoinNumber = CoinNumber
             Select Case Denomination
-                Case libBookingKiosk.clCCTEagleData.CCTEagleCoins.CentsQuarter
+                Case libBookingKiosk.clCCTEagleData.CCTEagleCoins.OneCentA
                     Amount = DepositAmountEnum.OneCent
-                Case libBookingKiosk.clCCTEagleData.CCTEagleCoins.CentsOne
+                Case libBookingKiosk.clCCTEagleData.CCTEagleCoins.OneCentB
                     Amount = DepositAmountEnum.OneCent
-                Case libBookingKiosk.clCCTEagleData.CCTEagleCoins.CentsFive
+                Case libBookingKiosk.clCCTEagleData.CCTEagleCoins.FiveCent
                     Amount = DepositAmountEnum.FiveCent
-                Case libBookingKiosk.clCCTEagleData.CCTEagleCoins.CentsTen
+                Case libBookingKiosk.clCCTEagleData.CCTEagleCoins.TenCent
                     Amount = DepositAmountEnum.TenCent
-                Case libBookingKiosk.clCCTEagleData.CCTEagleCoins.CentsTwentyFive
+                Case libBookingKiosk.clCCTEagleData.CCTEagleCoins.TwentyFiveCent
                     Amount = DepositAmountEnum.TwentyFiveCent
-                Case libBookingKiosk.clCCTEagleData.CCTEagleCoins.CentsFifty
+                Case libBookingKiosk.clCCTEagleData.CCTEagleCoins.FiftyCent
                     Amount = DepositAmountEnum.FiftyCent
-                Case libBookingKiosk.clCCTEagleData.CCTEagleCoins.DollarOne
+                Case libBookingKiosk.clCCTEagleData.CCTEagleCoins.HundredCent
                     Amount = DepositAmountEnum.HundredCent
                 Case Else
                     Reject = True
@@ -1304,23 +1304,23 @@ Public Class Acceptors
             _LastEventCount = EventCount
             _LastCoinNumber = CoinNumber
             Select Case Denomination
-                Case libBookingKiosk.clCCTPelicanoData.CCTPelicanoCoins.CentsQuarter
+                Case libBookingKiosk.clCCTPelicanoData.CCTPelicanoCoins.OneCentA
                     Amount = DepositAmountEnum.OneCent
-                Case libBookingKiosk.clCCTPelicanoData.CCTPelicanoCoins.CentsOne
+                Case libBookingKiosk.clCCTPelicanoData.CCTPelicanoCoins.OneCentB
                     Amount = DepositAmountEnum.OneCent
-                Case libBookingKiosk.clCCTPelicanoData.CCTPelicanoCoins.CentsTwo
+                Case libBookingKiosk.clCCTPelicanoData.CCTPelicanoCoins.FiveCentB
                     Amount = DepositAmountEnum.FiveCent
-                Case libBookingKiosk.clCCTPelicanoData.CCTPelicanoCoins.CentsFive
+                Case libBookingKiosk.clCCTPelicanoData.CCTPelicanoCoins.FiveCentA
                     Amount = DepositAmountEnum.FiveCent
-                Case libBookingKiosk.clCCTPelicanoData.CCTPelicanoCoins.CentsTen
+                Case libBookingKiosk.clCCTPelicanoData.CCTPelicanoCoins.TenCentA
                     Amount = DepositAmountEnum.TenCent
-                Case libBookingKiosk.clCCTPelicanoData.CCTPelicanoCoins.CentsTwentyFive
+                Case libBookingKiosk.clCCTPelicanoData.CCTPelicanoCoins.TwentyFiveCentA
                     Amount = DepositAmountEnum.TwentyFiveCent
-                Case libBookingKiosk.clCCTPelicanoData.CCTPelicanoCoins.CentsFifty
+                Case libBookingKiosk.clCCTPelicanoData.CCTPelicanoCoins.FiftyCentA
                     Amount = DepositAmountEnum.FiftyCent
-                Case libBookingKiosk.clCCTPelicanoData.CCTPelicanoCoins.DollarOne
+                Case libBookingKiosk.clCCTPelicanoData.CCTPelicanoCoins.HundredCentA
                     Amount = DepositAmountEnum.HundredCent
-                Case libBookingKiosk.clCCTPelicanoData.CCTPelicanoCoins.DollarTwo
+                Case libBookingKiosk.clCCTPelicanoData.CCTPelicanoCoins.HundredCentB
                     Amount = DepositAmountEnum.HundredCent
                 Case Else
                     Reject = True

@@ -40,7 +40,7 @@ Public Class Communication
         Try
             _Kiosk = ParrentService
         Catch ex As Exception
-            GlobalSettings.Log.AddEntry("Exception in Booking Communication Init: " & ex.Message, 1)
+            GlobalSettings.Log.AddEntry(BookingLog.LogSource.BookingKiosk, "Exception in Booking Communication Init: " & ex.Message)
         End Try
     End Sub
 

@@ -3,7 +3,7 @@ using System.Xml;
 using System.Collections;
 
 using CTI32NetLib;
-using CTI32NetLib.cti;
+using static CTI32NetLib.cti;
 
 namespace CTI32Engine
 {

@@ -124,7 +124,7 @@ namespace CTI32Engine
         log.Write(sd);
         if (cfg.sendStatsReport)
         {
-          cti.SetStatistic(cti.StatCommand.SR_STATDEVICE, -1, "");
+          cti.SetStatistic(cti.StatCommand.CTIENABLESTATS, -1, "");
         }
         if (cfg.dialMethod.Length > 0)
         {
@@ -174,17 +174,17 @@ namespace CTI32Engine
           {
             if (cfg.timeBetweenTouchTones > 0)
             {
-              cti.SetParmInt(cfg.boardData[i].dev, cti.Parm.DX_INTERDIGIT, cfg.timeBetweenTouchTones);
+              cti.SetParmInt(cfg.boardData[i].dev, cti.Parm.DXBD_T_IDD, cfg.timeBetweenTouchTones);
               log.Write("Time between Touchtones set to: {0}", cfg.timeBetweenTouchTones);
             }
             if (cfg.lengthOfTouchTone > 0)
             {
-              cti.SetParmInt(cfg.boardData[i].dev, cti.Parm.DX_NUMCP, cfg.lengthOfTouchTone);
+              cti.SetParmInt(cfg.boardData[i].dev, cti.Parm.DXBD_TTDATA, cfg.lengthOfTouchTone);
               log.Write("Length of Touchtone set to: {0}", cfg.lengthOfTouchTone);
             }
             if (cfg.flashTime > 0)
             {
-              cti.SetParmInt(cfg.boardData[i].dev, cti.Parm.DX_FLASHTIME, cfg.flashTime);
+              cti.SetParmInt(cfg.boardData[i].dev, cti.Parm.DXBD_FLASHTM, cfg.flashTime);
               log.Write("Flash Time set to: {0}", cfg.flashTime);
             }
           }
@@ -216,8 +216,8 @@ namespace CTI32Engine
             cfg.channelData[i].t1dev = cti.OpenGCPort(cfg.channelData[i].t1Name, 0, cfg.globalCallProtocol);
             // With GlobalCall, the voice resource is routed to the network device, whatever the
             // port's line type.
-            cti.Route(cti.RouteEnum.RESOURCE_ROUTE, cfg.channelData[i].chdev, cti.DevType.DEV_TYPE_VOICE, cfg.channelData[i].t1dev, cti.DevType.DEV_TYPE_NETWORK);
-            cti.SetStatistic(cti.StatCommand.SR_STSDEVICE, cfg.channelData[i].t1dev, cfg.channelData[i].port.ToString());
+            cti.Route(cti.RouteEnum.DOROUTE, cfg.channelData[i].chdev, cti.DevType.SC_VOX, cfg.channelData[i].t1dev, cti.DevType.SC_DTI);
+            cti.SetStatistic(cti.StatCommand.CTISTATSCHANNEL, cfg.channelData[i].t1dev, cfg.channelData[i].port.ToString());
             if (cfg.channelData[i].twoWay == 1)
             {
               cti.SetCap(cfg.channelData[i].t1dev, "outbound_only", 1);
@@ -226,12 +226,12 @@ namespace CTI32Engine
           }
           else if (cfg.channelData[i].lineType == 0 || cfg.channelData[i].lineType == 4)
           {
-            cti.SetHook(cfg.channelData[i].chdev, cti.HookState.DX_ONHOOK);
+            cti.SetHook(cfg.channelData[i].chdev, cti.HookState.ONHOOK);
             // On analog or PBX lines, the voice channel is also the line device, so t1dev and
             // chdev refer to the same handle.
             cfg.channelData[i].t1dev = cfg.channelData[i].chdev;
-            cti.Route(cti.RouteEnum.RESOURCE_ROUTE, cfg.channelData[i].chdev, cti.DevType.DEV_TYPE_VOICE, cfg.channelData[i].t1dev, cti.DevType.DEV_TYPE_ANALOG);
-            cti.SetStatistic(cti.StatCommand.SR_STSDEVICE, cfg.channelData[i].chdev, cfg.channelData[i].port.ToString());
+            cti.Route(cti.RouteEnum.DOROUTE, cfg.channelData[i].chdev, cti.DevType.SC_VOX, cfg.channelData[i].t1dev, cti.DevType.SC_LSI);
+            cti.SetStatistic(cti.StatCommand.CTISTATSCHANNEL, cfg.channelData[i].chdev, cfg.channelData[i].port.ToString());
             if (cfg.channelData[i].twoWay == 1)
             {
               cti.SetCap(cfg.channelData[i].t1dev, "outbound_only", 1);
@@ -245,9 +245,9 @@ namespace CTI32Engine
             // The voice resource is routed only when a voice port name was configured and chdev
             // was actually opened above.
             if (cfg.channelData[i].openName.Length > 0)
-              cti.Route(cti.RouteEnum.RESOURCE_ROUTE, cfg.channelData[i].chdev, cti.DevType.DEV_TYPE_VOICE, cfg.channelData[i].t1dev, cti.DevType.DEV_TYPE_NETWORK);
-            cti.SetHook(cfg.channelData[i].t1dev, cti.HookState.DX_ONHOOK);
-            cti.SetStatistic(cti.StatCommand.SR_STSDEVICE, cfg.channelData[i].t1dev, cfg.channelData[i].port.ToString());
+              cti.Route(cti.RouteEnum.DOROUTE, cfg.channelData[i].chdev, cti.DevType.SC_VOX, cfg.channelData[i].t1dev, cti.DevType.SC_DTI);
+            cti.SetHook(cfg.channelData[i].t1dev, cti.HookState.ONHOOK);
+            cti.SetStatistic(cti.StatCommand.CTISTATSCHANNEL, cfg.channelData[i].t1dev, cfg.channelData[i].port.ToString());
             if (cfg.channelData[i].twoWay == 1)
             {
               cti.SetCap(cfg.channelData[i].t1dev, "outbound_only", 1);
@@ -259,8 +259,8 @@ namespace CTI32Engine
             log.Write("Opening DTI Port {0} . . .", cfg.channelData[i].t1Name);
             cfg.channelData[i].t1dev = cti.OpenISDNPort(cfg.channelData[i].t1Name, 0);
             if (cfg.channelData[i].openName.Length > 0)
-              cti.Route(cti.RouteEnum.RESOURCE_ROUTE, cfg.channelData[i].chdev, cti.DevType.DEV_TYPE_VOICE, cfg.channelData[i].t1dev, cti.DevType.DEV_TYPE_NETWORK);
-            cti.SetStatistic(cti.StatCommand.SR_STSDEVICE, cfg.channelData[i].t1dev, cfg.channelData[i].port.ToString());
+              cti.Route(cti.RouteEnum.DOROUTE, cfg.channelData[i].chdev, cti.DevType.SC_VOX, cfg.channelData[i].t1dev, cti.DevType.SC_DTI);
+            cti.SetStatistic(cti.StatCommand.CTISTATSCHANNEL, cfg.channelData[i].t1dev, cfg.channelData[i].port.ToString());
             if (cfg.channelData[i].twoWay == 1)
             {
               cti.SetCap(cfg.channelData[i].t1dev, "outbound_only", 1);
@@ -272,8 +272,8 @@ namespace CTI32Engine
             log.Write("Opening MSI Port {0} . . .", cfg.channelData[i].t1Name);
             cfg.channelData[i].t1dev = cti.OpenStation(cfg.channelData[i].t1Name, 0);
             if (cfg.channelData[i].openName.Length > 0)
-              cti.Route(cti.RouteEnum.RESOURCE_ROUTE, cfg.channelData[i].chdev, cti.DevType.DEV_TYPE_VOICE, cfg.channelData[i].t1dev, cti.DevType.DEV_TYPE_MSI);
-            cti.SetStatistic(cti.StatCommand.SR_STSDEVICE, cfg.channelData[i].t1dev, cfg.channelData[i].port.ToString());
+              cti.Route(cti.RouteEnum.DOROUTE, cfg.channelData[i].chdev, cti.DevType.SC_VOX, cfg.channelData[i].t1dev, cti.DevType.SC_MSI);
+            cti.SetStatistic(cti.StatCommand.CTISTATSCHANNEL, cfg.channelData[i].t1dev, cfg.channelData[i].port.ToString());
             if (cfg.channelData[i].twoWay == 1)
             {
               cti.SetCap(cfg.channelData[i].t1dev, "outbound_only", 1);
@@ -417,7 +417,7 @@ namespace CTI32Engine
           if (cti.IsHangUp(cfg.channelData[i].t1dev) == 0)
           {
             log.Write("Stop: Hanging up on {0}", cfg.channelData[i].port);
-            cti.SetHook(cfg.channelData[i].t1dev, cti.HookState.DX_ONHOOK);
+            cti.SetHook(cfg.channelData[i].t1dev, cti.HookState.ONHOOK);
             cti.StopChannel(cfg.channelData[i].chdev);
           }
           // The pulse wakes a line thread that is idle and waiting for an outbound request, so it
@@ -485,7 +485,7 @@ namespace CTI32Engine
             if (cti.IsHangUp(cfg.channelData[i].t1dev) == 0)
             {
               log.Write("Stop: Hanging up on {0}", cfg.channelData[i].port);
-              cti.SetHook(cfg.channelData[i].t1dev, cti.HookState.DX_ONHOOK);
+              cti.SetHook(cfg.channelData[i].t1dev, cti.HookState.ONHOOK);
               cti.StopChannel(cfg.channelData[i].chdev);
             }
           }
@@ -602,7 +602,7 @@ namespace CTI32Engine
         }
         // A final statistics report is requested before cti.Stop, while the library is still
         // running.
-        cti.SetStatistic(cti.StatCommand.SR_STATREPORT, -1, "");
+        cti.SetStatistic(cti.StatCommand.CTISTATSREPORT, -1, "");
         cti.Stop();
         log.Write("CTI Stopped");
         if (cfg.dbConnection != null)
@@ -1020,20 +1020,20 @@ namespace CTI32Engine
         cfg.lookForAnalogCallerID = xmlCfg.GetValueBool("Default", "LookForAnalogCallerID");
         {
           string format = xmlCfg.GetValue("Default", "VoiceFormat");
-          cfg.vFormat = cti.VoiceFormat.DRT_KBPS48;
-          if (string.Compare(format, "Wave11", true) == 0) cfg.vFormat = cti.VoiceFormat.DRT_WAVE11;
-          if (string.Compare(format, "Wave6", true) == 0) cfg.vFormat = cti.VoiceFormat.DRT_WAVE6;
-          if (string.Compare(format, "Wave8", true) == 0) cfg.vFormat = cti.VoiceFormat.DRT_WAVE8;
-          if (string.Compare(format, "Kbps24", true) == 0) cfg.vFormat = cti.VoiceFormat.DRT_KBPS24;
-          if (string.Compare(format, "Kbps32", true) == 0) cfg.vFormat = cti.VoiceFormat.DRT_KBPS32;
-          if (string.Compare(format, "Kbps64", true) == 0) cfg.vFormat = cti.VoiceFormat.DRT_KBPS64;
-          if (string.Compare(format, "G726", true) == 0) cfg.vFormat = cti.VoiceFormat.DRT_G726;
-          if (string.Compare(format, "GSM610", true) == 0) cfg.vFormat = cti.VoiceFormat.DRT_GSM610;
-          if (string.Compare(format, "Wave8Mulaw", true) == 0) cfg.vFormat = cti.VoiceFormat.DRT_WAVE8MULAW;
-          if (string.Compare(format, "Wave11Mulaw", true) == 0) cfg.vFormat = cti.VoiceFormat.DRT_WAVE11MULAW;
-          if (string.Compare(format, "Wave8Alaw", true) == 0) cfg.vFormat = cti.VoiceFormat.DRT_WAVE8ALAW;
-          if (string.Compare(format, "Wave11Alaw", true) == 0) cfg.vFormat = cti.VoiceFormat.DRT_WAVE11ALAW;
-          if (string.Compare(format, "Vox8Mulaw", true) == 0) cfg.vFormat = cti.VoiceFormat.DRT_VOX8MULAW;
+          cfg.vFormat = cti.VoiceFormat.Kbps48;
+          if (string.Compare(format, "Wave11", true) == 0) cfg.vFormat = cti.VoiceFormat.Wave11;
+          if (string.Compare(format, "Wave6", true) == 0) cfg.vFormat = cti.VoiceFormat.Wave6;
+          if (string.Compare(format, "Wave8", true) == 0) cfg.vFormat = cti.VoiceFormat.Wave8;
+          if (string.Compare(format, "Kbps24", true) == 0) cfg.vFormat = cti.VoiceFormat.Kbps24;
+          if (string.Compare(format, "Kbps32", true) == 0) cfg.vFormat = cti.VoiceFormat.Kbps32;
+          if (string.Compare(format, "Kbps64", true) == 0) cfg.vFormat = cti.VoiceFormat.Kbps64;
+          if (string.Compare(format, "G726", true) == 0) cfg.vFormat = cti.VoiceFormat.G726;
+          if (string.Compare(format, "GSM610", true) == 0) cfg.vFormat = cti.VoiceFormat.GSM610;
+          if (string.Compare(format, "Wave8Mulaw", true) == 0) cfg.vFormat = cti.VoiceFormat.Wave8Mulaw;
+          if (string.Compare(format, "Wave11Mulaw", true) == 0) cfg.vFormat = cti.VoiceFormat.Wave11Mulaw;
+          if (string.Compare(format, "Wave8Alaw", true) == 0) cfg.vFormat = cti.VoiceFormat.Wave8Alaw;
+          if (string.Compare(format, "Wave11Alaw", true) == 0) cfg.vFormat = cti.VoiceFormat.Wave11Alaw;
+          if (string.Compare(format, "Vox8Mulaw", true) == 0) cfg.vFormat = cti.VoiceFormat.Vox8Mulaw;
         }
         cfg.perfectCall = xmlCfg.GetValueInt("Default", "PerfectCall");
         cfg.vapFileName = xmlCfg.GetValue("Default", "VapFileName");

@@ -161,7 +161,7 @@ namespace CTI32Engine
 					
 					string fn = cfg.vapFileName;
 					if ( fn.Length > 0 ) {
-						lineData.vapHandle = cti.FileOpen( fn, CTI32NetLib.cti.FileFlags.OF_READ | CTI32NetLib.cti.FileFlags.OF_SHARE_DENY_NONE );
+						lineData.vapHandle = cti.FileOpen( fn, CTI32NetLib.cti.FileFlags.O_RDONLY | CTI32NetLib.cti.FileFlags.O_SHARE_DENY_NONE );
 						log.Write("{0}: Opened VAP file: {1}",  lineData.port, fn );
 					}
 
@@ -195,7 +195,7 @@ namespace CTI32Engine
 										8, "",  ref buf, 
 										1
 										);
-									if (tc == CTI32NetLib.cti.TermCode.TIMEOUT)
+									if (tc == CTI32NetLib.cti.TermCode.TM_MAXTIME)
 										log.WritePort(lineData.port, "Timeout waiting for DNIS");
 								}
 								
@@ -234,8 +234,8 @@ namespace CTI32Engine
 								lineData.ani = ANI;
 							
 								//add stat support for inbound
-								CTI32NetLib.cti.SetStatistic(CTI32NetLib.cti.StatCommand.STAT_MAP_CALL, t1dev, lineData.did );
-								CTI32NetLib.cti.SetStatistic(CTI32NetLib.cti.StatCommand.STAT_MAP_ANI, t1dev, lineData.ani );
+								CTI32NetLib.cti.SetStatistic(CTI32NetLib.cti.StatCommand.CTISTATSDNIS, t1dev, lineData.did );
+								CTI32NetLib.cti.SetStatistic(CTI32NetLib.cti.StatCommand.CTISTATSANI, t1dev, lineData.ani );
 							}
 						}
 
@@ -259,8 +259,8 @@ namespace CTI32Engine
 							lineData.callerIDName = sCallerIDName;
 							
 							//add stat support for inbound
-							CTI32NetLib.cti.SetStatistic(CTI32NetLib.cti.StatCommand.STAT_MAP_CALL, t1dev, lineData.did );
-							CTI32NetLib.cti.SetStatistic(CTI32NetLib.cti.StatCommand.STAT_MAP_ANI, t1dev, lineData.ani );
+							CTI32NetLib.cti.SetStatistic(CTI32NetLib.cti.StatCommand.CTISTATSDNIS, t1dev, lineData.did );
+							CTI32NetLib.cti.SetStatistic(CTI32NetLib.cti.StatCommand.CTISTATSANI, t1dev, lineData.ani );
 						}
 
 						if (lineData.lineType == 0) {
@@ -274,8 +274,8 @@ namespace CTI32Engine
 							lineData.did = lineData.defaultDID;
 
 							//add stat support for inbound
-							CTI32NetLib.cti.SetStatistic(CTI32NetLib.cti.StatCommand.STAT_MAP_CALL, t1dev, lineData.did );
-							CTI32NetLib.cti.SetStatistic(CTI32NetLib.cti.StatCommand.STAT_MAP_ANI, t1dev, lineData.ani );
+							CTI32NetLib.cti.SetStatistic(CTI32NetLib.cti.StatCommand.CTISTATSDNIS, t1dev, lineData.did );
+							CTI32NetLib.cti.SetStatistic(CTI32NetLib.cti.StatCommand.CTISTATSANI, t1dev, lineData.ani );
 						}
 
 						if (lineData.lineType == 4) {
@@ -305,8 +305,8 @@ namespace CTI32Engine
 							lineData.callerIDName = "";
 							
 							//add stat support for inbound
-							CTI32NetLib.cti.SetStatistic(CTI32NetLib.cti.StatCommand.STAT_MAP_CALL, t1dev, lineData.did );
-							CTI32NetLib.cti.SetStatistic(CTI32NetLib.cti.StatCommand.STAT_MAP_ANI, t1dev, lineData.ani );
+							CTI32NetLib.cti.SetStatistic(CTI32NetLib.cti.StatCommand.CTISTATSDNIS, t1dev, lineData.did );
+							CTI32NetLib.cti.SetStatistic(CTI32NetLib.cti.StatCommand.CTISTATSANI, t1dev, lineData.ani );
 						}
 
 						if (lineData.lineType == 3) {

@@ -5,6 +5,12 @@ using System.Runtime.InteropServices;
 
 namespace CTI32NetLib 
 {
+    // Board event callbacks: 003's LineThread hands NewCall (bool, no arguments) to SetCallBack;
+    // the hang-up and fax page-break callbacks are registered the same way.
+    public delegate bool CallBack();
+    public delegate bool HangUp();
+    public delegate bool FaxCallBack();
+
     /// <summary>
     /// Summary description for cti.  This is the class that implements all CTI calls.
     /// If method declaration does not have comments that means it is the same cti.dll function.
@@ -125,7 +131,8 @@ namespace CTI32NetLib
             Wave11Mulaw,
             Wave8Alaw,
             Wave11Alaw,
-            Vox8Mulaw
+            Vox8Mulaw,
+            Kbps48      // the engine's default when VoiceFormat names none of the above
         }
 
         //
@@ -146,6 +153,7 @@ namespace CTI32NetLib
             , O_EXCL = 0x0400
             , O_TEXT = 0x4000
             , O_BINARY = 0x8000
+            , O_SHARE_DENY_NONE = 0x0040    // other processes may open the file too (003's VAP file)
         }
         //
         // GC Options
@@ -265,7 +273,12 @@ namespace CTI32NetLib
             DTG_SETBDMD =0x00000081,
             DTG_IDLTYP  =0x00000082,
             DTG_DSERRC  =0x00000083,
-            DTG_ENERRC  =0x00000084
+            DTG_ENERRC  =0x00000084,
+            // Open settings 003 gives each board: blocking for analog boards, pulse length and dial
+            // interval for T1 boards.
+            DX_BLOCKING      =0x40000001,
+            DTO_PULSE        =0x40000002,
+            DTO_DIALINTERVAL =0x40000003
         }
 
         public enum ConfAttrib:int
@@ -312,7 +325,8 @@ namespace CTI32NetLib
             CTISTATSCHANNEL     = 2,
             CTISTATSERROR	    = 3,
             CTISTATSDNIS		= 4,
-            CTISTATSANI		= 5
+            CTISTATSANI		= 5,
+            CTISTATSREPORT      = 6     // final statistics report, asked for by 003 before Stop
         }
         #endregion
 

@@ -771,8 +771,8 @@ CardSelectionEnd:
 
         'Play name of item
         If Not response = PhoneSystemRequestor.SetQuantityResponseType.BadItem Then
-            If _Prompts.ItemAddedToOrder(ActualQty, Description) = TermCode.Termkey Then
-                If _Prompts.CurrentOrder(ExtraFloat) = TermCode.Termkey Then
+            If _Prompts.ItemAddedToOrder(ActualQty, Description) = TermCode.TM_DIGIT Then
+                If _Prompts.CurrentOrder(ExtraFloat) = TermCode.TM_DIGIT Then
                     _Prompts.PlayBalanceRemaining(BalanceRemaining)
                 End If
             End If
@@ -847,7 +847,7 @@ CardSelectionEnd:
             _Prompts.CurrentOrder(RecordCount)
             'FOR EACH ROW IN TABLE
             For Each dr As DataRow In ds.Tables("Orders").Rows
-                If _Prompts.ItemAddedToOrder(dr("Qty"), dr("ProductDescription")) = TermCode.Termkey Then
+                If _Prompts.ItemAddedToOrder(dr("Qty"), dr("ProductDescription")) = TermCode.TM_DIGIT Then
                     _Prompts.OrderChangeOptions()
                 End If
 
@@ -1068,7 +1068,7 @@ CardSelectionEnd:
 
         Dim x As TermCode
 
-        x = CTI32NetLib.cti.Record(chdev, Source.ANALOG, VoiceFormat.PCM_8K, File, 0, 0, max_time_secs, max_silence_secs, "#", 1, 1, "C:\Program Files\Lockdown\Prompts\VoiceError.wav", DataLength, Time)
+        x = CTI32NetLib.cti.Record(chdev, Source.CTI_FILE, VoiceFormat.Wave8, File, 0, 0, max_time_secs, max_silence_secs, "#", 1, 1, "C:\Program Files\Lockdown\Prompts\VoiceError.wav", DataLength, Time)
 
         LogEntry("Response:" & x.ToString & "Recorded: " & File & " size: " & CStr(DataLength) & " Duration: " & CStr(Time), lineData)
         Return x

@@ -186,21 +186,21 @@ Public Class Prompts
     ''' </summary>
     Public Sub Play(ByVal Filename As String, ByRef TermCode As CTI32NetLib.cti.TermCode, ByVal TermDigits As String)
         ' Plays the named file, returns on abnormal termcode
-        If TermCode = CTI32NetLib.cti.TermCode.ieSuccess Then
-            TermCode = CTI32NetLib.cti.Play(_LineData.chdev, CTI32NetLib.cti.Source.ieFile, _cfg.vFormat, Filename, 0, "", TermDigits, 1, "")
+        If TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM Then
+            TermCode = CTI32NetLib.cti.Play(_LineData.chdev, CTI32NetLib.cti.Source.CTI_FILE, _cfg.vFormat, Filename, 0, "", TermDigits, 1, "")
         End If
     End Sub
 
     ' Plays the text string, returns on abnormal termcode
     Public Sub PlayTTS(ByVal TTSString As String, ByRef TermCode As CTI32NetLib.cti.TermCode)
-        If TermCode = CTI32NetLib.cti.TermCode.ieSuccess Then
+        If TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM Then
             TermCode = CTI32NetLib.cti.PlayTTS(_LineData.chdev, TTSString, "ANY", 1, "")
         End If
     End Sub
 
     ' Select Language
     Public Function SelectLanguage() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         ' These paths are built directly rather than through the map, so this works before
         ' Language has been set. Either recording can be cut short, and the second one is skipped
         ' if the first is interrupted.
@@ -211,14 +211,14 @@ Public Class Prompts
 
     ' Play the system closed prompt
     Public Function SystemClosed() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.SystemClosed)), TermCode)
         Return TermCode
     End Function
 
     ' Play the enter site code prompt
     Public Function EnterSiteCode() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.EnterSiteCode)), TermCode, "")
         Return TermCode
     End Function
@@ -228,7 +228,7 @@ Public Class Prompts
     Public Function PasswordUpdated(ByVal Password As String) As CTI32NetLib.cti.TermCode
 
         Dim i As Integer
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Dim TTSString As String = ""
         ' Puts a ";" before every character, so "1234" becomes ";1;2;3;4". An empty password gives
         ' an empty string.
@@ -248,14 +248,14 @@ Public Class Prompts
 
     ' Enter Password Prompt
     Public Function EnterPassword() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.EnterPassword)), TermCode, "")
         Return TermCode
     End Function
 
     ' Create Password Prompt
     Public Function CreatePassword() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         ' For Spanish, the enter-new-password recording is played in place of the create-password
         ' one.
         Select Case _Language
@@ -269,49 +269,49 @@ Public Class Prompts
 
     ' play account closed
     Public Function AccountClosed() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.AccountClosed)), TermCode)
         Return TermCode
     End Function
 
     ' play Enter your ID prompt
     Public Function EnterID() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.EnterID)), TermCode, "")
         Return TermCode
     End Function
 
     ' Enter new password         - used in pw change menu
     Public Function NewPassword() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.EnterNewPassword)), TermCode, "")
         Return TermCode
     End Function
 
     ' play number not recognized prompt
     Public Function NumberNotRecognized() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.NumberNotRecognized)), TermCode, "")
         Return TermCode
     End Function
 
     ' play Phone is having difficulties prompt
     Public Function GenericError() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.PhoneSystemProblem)), TermCode, "")
         Return TermCode
     End Function
 
     ' Play There is a problem reading the...
     Public Function ProductListProblem() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.ProductListProblem)), TermCode)
         Return TermCode
     End Function
 
     'Play Password with leading zero error 
     Public Function PasswordWithLeadZero() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.PasswordWithLeadZero)), TermCode)
         Return TermCode
     End Function
@@ -319,18 +319,18 @@ Public Class Prompts
     ' play A problem occurred while processing your card
     Public Sub CardProcessError()
         ' The code is discarded, so callers cannot tell whether the prompt was interrupted.
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.CardProcessError)), TermCode)
     End Sub
 
     Public Sub ProcessFail()
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.ProcessFail)), TermCode)
     End Sub
 
     ' play 1 to Change, 2 to keep, 3 to delete, 0 to Return to main menu
     Public Function OrderChangeOptions() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         ' Only 1, 2, 3 and * can cut these four prompts short. Any other key lets the sequence
         ' keep playing.
         Dim ValidDigits As String = "123*"
@@ -343,13 +343,13 @@ Public Class Prompts
 
     ' play No order on Record
     Public Function NothingOrdered() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.NoOrder)), TermCode)
         Return TermCode
     End Function
     ' play There was a problem reading that order
     Public Function OrderProblem() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.OrderReadingProblem)), TermCode)
         Return TermCode
     End Function
@@ -357,20 +357,20 @@ Public Class Prompts
 
     ' play Item cancelled
     Public Function ItemCancelled() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.ItemCancelled)), TermCode)
         Return TermCode
     End Function
 
     ' play item not changed
     Public Function ItemNotChanged() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.ItemNotChanged)), TermCode)
     End Function
 
     ' play Updated order is
     Public Function UpdatedOrder(ByVal Amount As Integer) As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.UpdatedOrderIs)), TermCode)
         PlayTTS(modGeneral.MoneyFormat(Amount), TermCode)
         Return TermCode
@@ -378,7 +378,7 @@ Public Class Prompts
 
     ' play Current order is  
     Public Function CurrentOrder(ByVal Amount As Integer) As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.CurrentOrderIs)), TermCode)
         PlayTTS(modGeneral.MoneyFormat(Amount), TermCode)
         Return TermCode
@@ -386,14 +386,14 @@ Public Class Prompts
 
     ' play Enter quantity of item
     Public Function EnterQuantity() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.EnterItemQty)), TermCode)
         Return TermCode
     End Function
 
     ' plays Enter item 
     Public Function EnterItem() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.EnterItemCode)), TermCode)
         Return TermCode
     End Function
@@ -405,7 +405,7 @@ Public Class Prompts
         Return ItemResponse(Type, 0)
     End Function
     Public Function ItemResponse(ByVal Type As OrderPromptType, ByVal Quantity As Integer) As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Select Case Type
             ' Only these three cases follow the recording with a spoken number.
             Case OrderPromptType.BALANCE_LIMIT
@@ -431,7 +431,7 @@ Public Class Prompts
 
     ' plays # item added to your order
     Public Function ItemAddedToOrder(ByVal Quantity As Integer, ByVal Description As String) As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         ' The spoken quantity and description come before the recording. For example, 3 and "Soap"
         ' speak "3 Soap", followed by the ordered prompt.
         PlayTTS(Quantity & " " & Description, TermCode)
@@ -442,12 +442,12 @@ Public Class Prompts
     Public Function IntroMusic() As CTI32NetLib.cti.TermCode
         ' This calls the library directly instead of going through Play, so it always plays and
         ' returns the library's code as it is.
-        Return CTI32NetLib.cti.Play(_LineData.chdev, CTI32NetLib.cti.Source.ieFile, _cfg.vFormat, System.IO.Path.Combine(_WavPath, "Intro.wav"), 0, "", "", 1, "")
+        Return CTI32NetLib.cti.Play(_LineData.chdev, CTI32NetLib.cti.Source.CTI_FILE, _cfg.vFormat, System.IO.Path.Combine(_WavPath, "Intro.wav"), 0, "", "", 1, "")
     End Function
 
     ' play Press 1 to hear your order otherwise press 2 for systems options
     Public Function RepeatOptions() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.RepeatOptions)), TermCode)
         Return TermCode
     End Function
@@ -456,7 +456,7 @@ Public Class Prompts
     Public Function PlayMainMenu(ByVal OrderExists As Boolean, ByVal Version As Integer, _
                 Optional ByVal PhoneTimeAllowed As Boolean = False, Optional ByVal AllowPasswordChange As Boolean = True, Optional ByVal CreditCardAllowed As Boolean = False) As CTI32NetLib.cti.TermCode
 
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Dim ValidDigits As String = "0123456789"
 
         ' All options share one chain, so a key pressed during any option skips every option after
@@ -497,7 +497,7 @@ Public Class Prompts
 
     ' Play balance remaining less spending
     Public Function PlayBalanceRemaining(ByVal Balance As Integer) As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Dim newbalance As Integer
         newbalance = Balance
         ' A negative balance is spoken as zero. PlayActualBalance does not clamp, so it speaks
@@ -511,7 +511,7 @@ Public Class Prompts
 
     ' you can spend AMOUNT
     Public Function YouCanSpend(ByVal Amount As Integer) As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Dim newamount As Integer
         newamount = Amount
         ' A negative amount is spoken as zero.
@@ -523,7 +523,7 @@ Public Class Prompts
 
     ' play balance remaining before spending
     Public Function PlayActualBalance(ByVal Amount As Integer) As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.YouHave)), TermCode)
         PlayTTS(modGeneral.MoneyFormat(Amount), TermCode)
         Return TermCode
@@ -531,7 +531,7 @@ Public Class Prompts
 
     'Play Payment Method List
     Public Function PaymentMethodList(ByVal PaymentMethods As ArrayList) As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Dim I As Integer = 0
         ' Cards are numbered from 1 in list order, and that number is the key the caller is told
         ' to press.
@@ -562,7 +562,7 @@ Public Class Prompts
 
     ' Play the credit card info and prompt to enter correct card
     Public Function CorrectCard(ByVal PaymentMethod As ResidentCardService.WSPaymentMethod2) As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         PlayTTS(PaymentMethod.CardType, TermCode)
         EndingIn()
         PlayTTS(PaymentMethod.MaskedAccount.Trim("*"c), TermCode)
@@ -572,21 +572,21 @@ Public Class Prompts
 
     ' Play  1 For Yes 2 for no
     Public Function YesOrNo() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.YesOrNo)), TermCode)
         Return TermCode
     End Function
 
     'pay Amount
     Public Function Amount() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.Amount)), TermCode)
         Return TermCode
     End Function
 
     ' play Error amount is too high
     Public Function ErrorAmount() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.ErrorAmmount)), TermCode)
         Return TermCode
     End Function
@@ -600,7 +600,7 @@ Public Class Prompts
 
     'plya your amount is
     Public Function AmmountIs(ByVal Ammount As Integer) As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
 
         Play(CStr(_WavHash.Item(WavFiles.AmmountIs)), TermCode)
         PlayTTS(modGeneral.MoneyFormat(Ammount), TermCode)
@@ -618,7 +618,7 @@ Public Class Prompts
 
     ' play recept number
     Public Function Recept(ByVal Ammount As Integer) As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.Recept)), TermCode)
         PlayTTS(modGeneral.MoneyFormat(Fee(Ammount) + Ammount), TermCode)
         Return TermCode
@@ -627,67 +627,67 @@ Public Class Prompts
 
     ' play press
     Public Function Press() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.Press)), TermCode)
         Return TermCode
     End Function
 
     ' play for your 
     Public Function ForYour() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.ForYour)), TermCode)
         Return TermCode
     End Function
 
     ' play ending in 
     Public Function EndingIn() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.EndingIn)), TermCode)
         Return TermCode
     End Function
 
     ' play To return to the main menu
     Public Function ReturnToMainMenu() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.ReturnToMainMenu)), TermCode)
         Return TermCode
     End Function
 
     ' play to continue
     Public Function ToContinue() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.ToContinue)), TermCode)
         Return TermCode
     End Function
 
     ' play you owe what
     Public Function YouOwe() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.YouOwe)), TermCode)
 
     End Function
 
     ' play no debt exists
     Public Function NoDebt() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.NoDebt)), TermCode)
     End Function
 
     ' play enter amount of money
     Public Function EnterAmmount() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.EnterAmount)), TermCode)
     End Function
 
     ' play not enouge money
     Public Function NotEnoughMoney() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.NotEnoughMoney)), TermCode)
     End Function
 
     'play you have entered
     Public Function YouHaveEnterd(ByVal Amount As Integer) As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.YouHaveEntered)), TermCode)
         PlayTTS(modGeneral.MoneyFormat(Amount), TermCode)
         Return TermCode
@@ -695,18 +695,18 @@ Public Class Prompts
 
     'Play is correct
     Public Function IsCorrect() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.IsCorrect)), TermCode)
     End Function
 
     'Play is not correct
     Public Function IsIncorrect() As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.IsIncorrect)), TermCode)
     End Function
     'You have ordered for Amount
     Public Function YouHaveOrderd(ByVal Amount As Integer) As CTI32NetLib.cti.TermCode
-        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.ieSuccess
+        Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.YouHaveOrderd)), TermCode)
         PlayTTS(modGeneral.MoneyFormat(Amount), TermCode)
         Play(CStr(_WavHash.Item(WavFiles.InPhoneTime)), TermCode)

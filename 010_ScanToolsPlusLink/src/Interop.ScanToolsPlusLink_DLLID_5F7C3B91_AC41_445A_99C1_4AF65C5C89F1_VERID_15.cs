@@ -75,6 +75,11 @@ namespace ScanToolsPlusLink
         void FindAndConfigureScannerAsync([In] ScannerSearchHints searchHints, [In] L_SCANNERMODEL_ENUM specificScanner);
         [TypeLibFunc((short)0x40), MethodImpl(MethodImplOptions.InternalCall), DispId(0x1c)]
         void ScanAsync();
+        // The licence key the client hands over, and the scanner the manager has configured.
+        [DispId(1)]
+        string License { [return: MarshalAs(UnmanagedType.BStr)] get; [param: In, MarshalAs(UnmanagedType.BStr)] set; }
+        [DispId(2)]
+        Scanner ActiveScanner { [return: MarshalAs(UnmanagedType.Interface)] get; }
     }
 
     /// <summary>

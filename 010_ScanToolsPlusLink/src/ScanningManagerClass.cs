@@ -107,5 +107,41 @@ namespace ScanToolsPlusLink
         public virtual extern void FindAndConfigureScannerAsync([In] ScanToolsPlusLink.ScannerSearchHints searchHints, [In] ScanToolsPlusLink.L_SCANNERMODEL_ENUM specificScanner);
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc((short) 0x40), DispId(0x1c)]
         public virtual extern void ScanAsync();
+        [DispId(1)]
+        public virtual extern string License { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] [return: MarshalAs(UnmanagedType.BStr)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] [param: In, MarshalAs(UnmanagedType.BStr)] set; }
+        [DispId(2)]
+        public virtual extern ScanToolsPlusLink.Scanner ActiveScanner { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] [return: MarshalAs(UnmanagedType.Interface)] get; }
+        // The scanner events (_IScanningManagerEvents_Event), raised through the connection point.
+        public virtual extern event ScanToolsPlusLink._IScanningManagerEvents_ClipEventHandler Clip;
+        public virtual extern event ScanToolsPlusLink._IScanningManagerEvents_DiagDataAvailableEventHandler DiagDataAvailable;
+        public virtual extern event ScanToolsPlusLink._IScanningManagerEvents_DocCancelledEventHandler DocCancelled;
+        public virtual extern event ScanToolsPlusLink._IScanningManagerEvents_DocCompleteEventHandler DocComplete;
+        public virtual extern event ScanToolsPlusLink._IScanningManagerEvents_DocInitEventHandler DocInit;
+        public virtual extern event ScanToolsPlusLink._IScanningManagerEvents_DocRejectedEventHandler DocRejected;
+        public virtual extern event ScanToolsPlusLink._IScanningManagerEvents_DocStackedEventHandler DocStacked;
+        public virtual extern event ScanToolsPlusLink._IScanningManagerEvents_FormIdentifiedEventHandler FormIdentified;
+        public virtual extern event ScanToolsPlusLink._IScanningManagerEvents_OnDiagDataAvailableEventHandler OnDiagDataAvailable;
+        public virtual extern event ScanToolsPlusLink._IScanningManagerEvents_OnDocCompleteEventHandler OnDocComplete;
+        public virtual extern event ScanToolsPlusLink._IScanningManagerEvents_OnGeneralErrorEventHandler OnGeneralError;
+        public virtual extern event ScanToolsPlusLink._IScanningManagerEvents_OnScanErrorEventHandler OnScanError;
+        public virtual extern event ScanToolsPlusLink._IScanningManagerEvents_OnScannerButtonPressedEventHandler OnScannerButtonPressed;
+        public virtual extern event ScanToolsPlusLink._IScanningManagerEvents_OnSessionCompleteEventHandler OnSessionComplete;
+        public virtual extern event ScanToolsPlusLink._IScanningManagerEvents_OnSheetAtPrintHeadEventHandler OnSheetAtPrintHead;
+        public virtual extern event ScanToolsPlusLink._IScanningManagerEvents_PreScoreEventHandler PreScore;
+        public virtual extern event ScanToolsPlusLink._IScanningManagerEvents_PreTerminateEventHandler PreTerminate;
+        public virtual extern event ScanToolsPlusLink._IScanningManagerEvents_ResolvedEventHandler Resolved;
+        public virtual extern event ScanToolsPlusLink._IScanningManagerEvents_ScanErrorEventHandler ScanError;
+        public virtual extern event ScanToolsPlusLink._IScanningManagerEvents_ScannerButtonPressedEventHandler ScannerButtonPressed;
+        public virtual extern event ScanToolsPlusLink._IScanningManagerEvents_ScannerFoundEventHandler ScannerFound;
+        public virtual extern event ScanToolsPlusLink._IScanningManagerEvents_ScannerSearchEventHandler ScannerSearch;
+        public virtual extern event ScanToolsPlusLink._IScanningManagerEvents_ServerMessageBoxEventHandler ServerMessageBox;
+        public virtual extern event ScanToolsPlusLink._IScanningManagerEvents_SessionCompleteEventHandler SessionComplete;
+        public virtual extern event ScanToolsPlusLink._IScanningManagerEvents_SessionInitEventHandler SessionInit;
+        public virtual extern event ScanToolsPlusLink._IScanningManagerEvents_SheetAcquiredEventHandler SheetAcquired;
+        public virtual extern event ScanToolsPlusLink._IScanningManagerEvents_SheetCancelledEventHandler SheetCancelled;
+        public virtual extern event ScanToolsPlusLink._IScanningManagerEvents_SheetCompleteEventHandler SheetComplete;
+        public virtual extern event ScanToolsPlusLink._IScanningManagerEvents_SheetInitEventHandler SheetInit;
+        public virtual extern event ScanToolsPlusLink._IScanningManagerEvents_SheetStackedEventHandler SheetStacked;
+        public virtual extern event ScanToolsPlusLink._IScanningManagerEvents_XPrintEventHandler XPrint;
     }
 }

@@ -156,6 +156,24 @@ Public Delegate Sub LoadVirtualDebitCardlessCompletedEventHandler(ByVal sender A
 <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
 Public Delegate Sub LoadVirtualDebitCardless2CompletedEventHandler(ByVal sender As Object, ByVal e As LoadVirtualDebitCardless2CompletedEventArgs)
 
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+Public Delegate Sub UnloadDebitCardCompletedEventHandler(ByVal sender As Object, ByVal e As UnloadDebitCardCompletedEventArgs)
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+Public Delegate Sub UnloadDebitCard2CompletedEventHandler(ByVal sender As Object, ByVal e As UnloadDebitCard2CompletedEventArgs)
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+Public Delegate Sub VirtualCardlessDebitLoadCompletedEventHandler(ByVal sender As Object, ByVal e As VirtualCardlessDebitLoadCompletedEventArgs)
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+Public Delegate Sub VirtualCardlessDebitLoad2CompletedEventHandler(ByVal sender As Object, ByVal e As VirtualCardlessDebitLoad2CompletedEventArgs)
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+Public Delegate Sub VirtualCardlessDebitLoad3CompletedEventHandler(ByVal sender As Object, ByVal e As VirtualCardlessDebitLoad3CompletedEventArgs)
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+Public Delegate Sub VirtualCardDebitLoadCompletedEventHandler(ByVal sender As Object, ByVal e As VirtualCardDebitLoadCompletedEventArgs)
+
 ''' <summary>
 ''' Result here is clWSDebitRelease, while VirtualCardlessDebitLoad2 and
 ''' VirtualCardlessDebitLoad3 below return String. A caller moving between these classes must

@@ -1076,3 +1076,18 @@ Public Class UnloadDebitCard2CompletedEventArgs
         End Get
     End Property
 End Class
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.3752.0"),  _
+ System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://secure.alvoza.com/SecureService/DebitCards")>  _
+Public Enum Responses
+    Success
+    Failure
+End Enum
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.3752.0"),  _
+ System.SerializableAttribute(),  _
+ System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://secure.alvoza.com/SecureService/DebitCards")>  _
+Public Enum PaymentMethodTypes
+    PropertyCreditCard
+End Enum

@@ -13,6 +13,8 @@ Public Class BookingLog
         Acceptors
         BookingService
         Database
+        AcceptorLog
+        BookingKiosk
     End Enum
 
     Private _LogFile As FileStream
