@@ -176,7 +176,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub _WITS_MaximumChanged(ByVal Max As Long)
+    Private Sub _WITS_MaximumChanged(ByVal Max As Long) Handles _WITS.MaximumChanged
         Try
             UltraStatusBar1.Panels("Progress").ProgressBarInfo.Maximum = Max
             UltraStatusBar1.Panels("Progress").Visible = True
@@ -188,7 +188,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub _WITS_ProgressUpdate(ByVal Value As Long)
+    Private Sub _WITS_ProgressUpdate(ByVal Value As Long) Handles _WITS.ProgressUpdate
         Try
             UltraStatusBar1.Panels("Progress").ProgressBarInfo.Value = Value
             UltraStatusBar1.Refresh()

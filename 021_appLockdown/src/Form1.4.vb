@@ -109,7 +109,7 @@ Partial Public Class Form1
     ''' because Result stays No. The exit prompt appears only when no screen is active, and both No
     ''' and Cancel keep the program open. _bImmediateClose skips both checks.
     ''' </summary>
-    Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Dim Result As MsgBoxResult = MsgBoxResult.No
 
         If _bImmediateClose = False Then
@@ -167,7 +167,7 @@ Partial Public Class Form1
         Cursor.Current = Cursors.Default
     End Sub
 
-    Private Sub Form1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Form1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
         ' F1 opens the resident edit screen only while the Residents group is visible.
         If e.KeyCode = Keys.F1 And UltraExplorerBar1.Groups("Residents").Visible Then

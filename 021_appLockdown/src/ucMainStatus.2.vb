@@ -9,7 +9,7 @@ Partial Public Class ucMainStatus
         InitializeComponent()
     End Sub
 
-    Private Sub lnkProcessOrders_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lnkProcessOrders.Click
+    Private Sub lnkProcessOrders_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lnkProcessOrders.Click, lblProcessOrders.Click
 
         RaiseEvent Post()
 
