@@ -1225,8 +1225,8 @@ Public Class Database
     ''' The Index rises until the name and index pair is unused, so a third criterion on the same
     ''' name gets Index 2. GroupID 0 is the core group.
     ''' </summary>
-    Public Sub AddSelectParameter(ByVal Name As String, ByVal Value As Object, ByVal Test As SearchParameter.ParamTestEnum, _
-                                  ByVal Order As SearchParameter.OrderCriteriaEnum, ByVal IsJoin As Boolean, Optional ByVal GroupID As Long = 0)
+    Public Sub AddSelectParameter(ByVal Name As String, ByVal Value As Object, Optional ByVal Test As SearchParameter.ParamTestEnum = SearchParameter.ParamTestEnum.Equal, _
+                                  Optional ByVal Order As SearchParameter.OrderCriteriaEnum = SearchParameter.OrderCriteriaEnum.None, Optional ByVal IsJoin As Boolean = False, Optional ByVal GroupID As Long = 0)
         Dim param As New SearchParameter
         SyncLock _ThreadLock
             'Set the default ParameterCriteria values

@@ -2,13 +2,15 @@ Option Strict On
 Option Explicit On
 
 
+Namespace My
+
 <Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute(),  _
  Global.System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.VisualStudio.Editors.SettingsDesigner.SettingsSingleFileGenerator", "15.9.0.0"),  _
  Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
-Partial Friend NotInheritable Class Settings
+Partial Friend NotInheritable Class MySettings
     Inherits Global.System.Configuration.ApplicationSettingsBase
     
-    Private Shared defaultInstance As Settings = CType(Global.System.Configuration.ApplicationSettingsBase.Synchronized(New Settings()),Settings)
+    Private Shared defaultInstance As MySettings = CType(Global.System.Configuration.ApplicationSettingsBase.Synchronized(New MySettings()),MySettings)
     
 #Region "My.Settings Auto-Save Functionality"
 #If _MyType = "WindowsForms" Then
@@ -25,7 +27,7 @@ Partial Friend NotInheritable Class Settings
 #End If
 #End Region
     
-    Public Shared ReadOnly Property [Default]() As Settings
+    Public Shared ReadOnly Property [Default]() As MySettings
         Get
             
 #If _MyType = "WindowsForms" Then
@@ -202,4 +204,38 @@ Partial Friend NotInheritable Class Settings
             Return CType(Me("PelnoLioDB17241ConnectionString"),String)
         End Get
     End Property
+    
+    <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
+     Global.System.Configuration.DefaultSettingValueAttribute("Data Source=(local)\PRIDELOR;Initial Catalog=ElneRio15169;Integrated Security=True")>  _
+    Public ReadOnly Property ElneRio15169ConnectionString() As String
+        Get
+            Return CType(Me("ElneRio15169ConnectionString"),String)
+        End Get
+    End Property
+    
+    <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
+     Global.System.Configuration.DefaultSettingValueAttribute("Data Source=(local)\PRIDELOR;Initial Catalog=TormeVik;Integrated Security=True")>  _
+    Public ReadOnly Property TormeVikConnectionString() As String
+        Get
+            Return CType(Me("TormeVikConnectionString"),String)
+        End Get
+    End Property
 End Class
+
+<Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
+ Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+ Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>  _
+Friend Module MySettingsProperty
+
+    <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
+    Friend ReadOnly Property Settings() As Global.clDatabase.My.MySettings
+        Get
+            Return Global.clDatabase.My.MySettings.Default
+        End Get
+    End Property
+End Module
+End Namespace

@@ -1,5 +1,5 @@
 Imports clDatabase
-Namespace Global.brameTec
+Namespace Global.clDatabase
 Partial Public Class DataAdaptorInitializer
     Inherits System.ComponentModel.Component
 

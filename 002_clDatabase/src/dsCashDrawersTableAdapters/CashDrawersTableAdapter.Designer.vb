@@ -393,7 +393,7 @@ Namespace dsCashDrawersTableAdapters
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")> _
         Private Sub InitConnection()
             Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Settings.Default.PelnoLioDB5073ConnectionString
+            Me._connection.ConnectionString = My.Settings.PelnoLioDB5073ConnectionString
         End Sub
 
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _

@@ -291,7 +291,7 @@ Namespace dsCommunicationLinksTableAdapters
             Me._connection = New Global.System.Data.SqlClient.SqlConnection()
             ' Only the connection string is set here. The connection is opened and closed per
             ' call, either by the methods below or by the DataAdapter.
-            Me._connection.ConnectionString = Settings.Default.PelnoLioDB5ConnectionString1
+            Me._connection.ConnectionString = My.Settings.PelnoLioDB5ConnectionString1
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -253,7 +253,7 @@ Namespace dsRestrictionLimitsTableAdapters
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
         Private Sub InitConnection()
             Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Settings.Default.PelnoLioDB1ConnectionString
+            Me._connection.ConnectionString = My.Settings.PelnoLioDB1ConnectionString
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

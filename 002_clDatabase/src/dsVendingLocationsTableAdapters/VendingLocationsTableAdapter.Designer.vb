@@ -228,7 +228,7 @@ Namespace dsVendingLocationsTableAdapters
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
         Private Sub InitConnection()
             Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = Settings.Default.PelnoLioDB48ConnectionString
+            Me._connection.ConnectionString = My.Settings.PelnoLioDB48ConnectionString
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
