@@ -164,8 +164,8 @@ Public Class RemoteConnector
                     End If
 
                     If Not objInitDatabase.LoginUser(site, Globals.GlobalSettings.StationConfig.ServiceUserName, "<SERVICE_USER_PASSWORD>") Then
-                        ConnectToLockdown = False
                         EventLogEntry("Lockdown Login Failure", EventLogType.Error)
+                        Return False
                     End If
                 End If
 
@@ -298,7 +298,7 @@ Public Class RemoteConnector
                 Dim EVType As Object = Type
 
                 If Globals.GlobalSettings.UserOptions.LogEventsInsteadOfEventViewer("") Then
-                    Dim diagLog As DiagnosticLog = New DiagnosticLog(DiagnosticLog.Source.ServiceLog, False)
+                    Dim diagLog As DiagnosticLog = New DiagnosticLog(DiagnosticLog.Source.LockdownService, False)
 
                     diagLog.LogFolder = Globals.GlobalSettings.UserOptions.LogEventFolder("")
 

@@ -26,7 +26,7 @@ Partial Public Class RequestFiller
 
                 'Find resident by pre-pin number
                 Dim feResidents As New FinancialEntityList
-                feResidents.DBFind(True, FinancialEntityList.DBFindEnum.PhonePIN, sTokens(4))
+                feResidents.DBFind(True, FinancialEntityList.DBFindEnum.ByPhoneID, sTokens(4))
 
                 If feResidents.Count > 0 Then
 
@@ -66,7 +66,7 @@ Partial Public Class RequestFiller
                     End If
 
                 Else
-                    modMisc.EventLogEntry(GetType(RequestFiller), String.Format("Resident with residentID {0} not found.", sTokens(4)), EventLogType.ErrorMsg)
+                    modMisc.EventLogEntry(GetType(RequestFiller), String.Format("Resident with residentID {0} not found.", sTokens(4)), EventLogType.Error)
                     result = GetUpdatedResidentPINResponse.Failure
                 End If
 
@@ -106,7 +106,7 @@ Partial Public Class RequestFiller
 
                 'Find resident by pre-pin number
                 Dim feResidents As New FinancialEntityList
-                feResidents.DBFind(True, FinancialEntityList.DBFindEnum.PhonePIN, sTokens(4))
+                feResidents.DBFind(True, FinancialEntityList.DBFindEnum.ByPhoneID, sTokens(4))
 
                 If feResidents.Count > 0 Then
 
@@ -133,7 +133,7 @@ Partial Public Class RequestFiller
                                 strPIN = CStr(GetSecureRandomNumber(iMinPIN, iPINMax))
 
                                 While Not bIsUnique
-                                    fe.DBFind(True, FinancialEntityList.DBFindEnum.PhonePIN, strPIN)
+                                    fe.DBFind(True, FinancialEntityList.DBFindEnum.ByPhoneID, strPIN)
                                     If fe.Count = 0 Then
                                         bIsUnique = True
                                     Else
@@ -502,7 +502,7 @@ Partial Public Class RequestFiller
 
         If sTokens(5) Then
             If Globals.GlobalSettings.UserOptions.ATMFlagRestrictionID > 0 Then
-                funds.DBFind(False, FinancialEntityList.DBFindEnum.FlagRestrictionID, Globals.GlobalSettings.UserOptions.ATMFlagRestrictionID)
+                funds.DBFind(False, FinancialEntityList.DBFindEnum.WithRestrictionIDManAssigned, Globals.GlobalSettings.UserOptions.ATMFlagRestrictionID)
             End If
         End If
 
@@ -527,7 +527,7 @@ Partial Public Class RequestFiller
         ' Otherwise every entry gets FALSE.
         If CBool(sTokens(5)) Then
             If Globals.GlobalSettings.UserOptions.ATMFlagRestrictionID > 0 Then
-                newClosedFEL.DBFind(False, FinancialEntityList.DBFindEnum.FlagRestrictionID, Globals.GlobalSettings.UserOptions.ATMFlagRestrictionID)
+                newClosedFEL.DBFind(False, FinancialEntityList.DBFindEnum.WithRestrictionIDManAssigned, Globals.GlobalSettings.UserOptions.ATMFlagRestrictionID)
             End If
         End If
 

@@ -842,13 +842,13 @@ Partial Public Class RequestFiller
         Dim dsQueued As New DataSet
 
         Dim oCashDrawerList As New CashDrawerList
-        oCashDrawerList.DBFind(CashDrawerList.DBFindEnum.None_14_Location_Code_String, sTokens(ProcessUncountedCashTransactionsFormat.ATMCode))
+        oCashDrawerList.DBFind(CashDrawerList.DBFindEnum.ByATMCode, sTokens(ProcessUncountedCashTransactionsFormat.ATMCode))
 
         If oCashDrawerList.Count > 0 Then
             Dim oMoneyCounts As New TransactionList
             ' Only the first drawer returned for the location code is used. Other drawers sharing
             ' that code are not counted.
-            oMoneyCounts.DBFind(True, TransactionList.DBFindEnum.All_Money_Counts_for_Cash_Drawer_51, oCashDrawerList(0).CashDrawerID)
+            oMoneyCounts.DBFind(True, TransactionList.DBFindEnum.UncountedCashByDrawer, oCashDrawerList(0).CashDrawerID)
 
             oMoneyCounts.LoadDetailList()
 
@@ -940,7 +940,7 @@ Partial Public Class RequestFiller
         Dim dsTransactions As DataSet = GetDataSetForATMDrawerCountTransactions()
 
         Dim oCashDrawerList As New CashDrawerList
-        oCashDrawerList.DBFind(CashDrawerList.DBFindEnum.None_14_Location_Code_String, sTokens(ProcessLoadDrawerCountTransactionsFormat.ATMCode))
+        oCashDrawerList.DBFind(CashDrawerList.DBFindEnum.ByATMCode, sTokens(ProcessLoadDrawerCountTransactionsFormat.ATMCode))
 
         If oCashDrawerList.Count > 0 Then
 
@@ -955,22 +955,22 @@ Partial Public Class RequestFiller
             Dim dr As DataRow = dsTransactions.Tables("Transactions").NewRow
 
             Select Case eCountType
-                Case Transaction.TransactionCountTypes.MoneyCountTransaction_0
+                Case Transaction.TransactionCountTypes.Count
                     Dim toList As New TransactionList
-                    toList.DBFind(True, TransactionList.DBFindEnum.AllById_4, iCountResponse)
+                    toList.DBFind(True, TransactionList.DBFindEnum.TransactionByID, iCountResponse)
                     If toList.Count < 1 Then Throw New Exception("Money Count with ID " & iCountResponse & " not found")
                     dr("DatePosted") = toList(0).DateCleared
                     ' Money count transactions are grouped under the count's own ID.
-                    oCountTransactions.DBFind(True, TransactionList.DBFindEnum.None_20_Grp_ID, iCountResponse)
-                Case Transaction.TransactionCountTypes.Fundamental_Source_1
+                    oCountTransactions.DBFind(True, TransactionList.DBFindEnum.ByMoneyCountID, iCountResponse)
+                Case Transaction.TransactionCountTypes.Stash
                     Dim tgList As New TransactionGroupList
-                    tgList.DBFind(TransactionGroupList.DBFindEnum.GrpID_1, iCountResponse)
+                    tgList.DBFind(TransactionGroupList.DBFindEnum.ByTransactionGroupID, iCountResponse)
                     If tgList.Count < 1 Then Throw New Exception("Stash with ID " & iCountResponse & " not found")
                     dr("DatePosted") = tgList(0).DateCreated
                     ' Transactions for a stash are stored under the negated group ID, so stash 42
                     ' is looked up as group -42. Dropping the sign would return the transactions
                     ' of money count 42 instead.
-                    oCountTransactions.DBFind(True, TransactionList.DBFindEnum.None_20_Grp_ID, iCountResponse * -1)
+                    oCountTransactions.DBFind(True, TransactionList.DBFindEnum.ByMoneyCountID, iCountResponse * -1)
                 Case Else
                     Throw New NotImplementedException(eCountType.ToString)
             End Select
@@ -1033,7 +1033,7 @@ Partial Public Class RequestFiller
 
         Dim oUserList As New UserList
         ' Only the first user with this login name is checked.
-        oUserList.DBFind(UserList.DBFindEnum.All_20_User_Login_Name, sUsername)
+        oUserList.DBFind(UserList.DBFindEnum.ATMLogin, sUsername)
 
         If oUserList.Count > 0 Then
             Dim oUser As User
@@ -1064,9 +1064,9 @@ Partial Public Class RequestFiller
                     dsUser.Tables("User").Rows.Add(drowUser)
 
                     Dim oUserList2 As New UserList
-                    ' Each record returned by the ByUserID_21 lookup supplies one Groups row, with
+                    ' Each record returned by the ActiveGroupsAssignedToUser lookup supplies one Groups row, with
                     ' its UserID stored as GroupID.
-                    oUserList2.DBFind(UserList.DBFindEnum.ByUserID_21, oUser.UserID)
+                    oUserList2.DBFind(UserList.DBFindEnum.ActiveGroupsAssignedToUser, oUser.UserID)
 
                     Dim drowGroup As DataRow
                     For Each oUserGroup As User In oUserList2
@@ -1097,12 +1097,12 @@ Partial Public Class RequestFiller
 
     ''' <summary>
     ''' Returns EntityID mapped to privilege level as a serialized dictionary. The EntityIDs token
-    ''' is passed whole to the GuidIn_700 lookup. When nothing matches, the dictionary is empty.
+    ''' is passed whole to the EntityIDList lookup. When nothing matches, the dictionary is empty.
     ''' </summary>
     Private Function ProcessGetResidentPrivilegeLevels(ByVal sTokens As String()) As String
 
         Dim list As New FinancialEntityList
-        list.DBFind(True, FinancialEntityList.DBFindEnum.GuidIn_700, sTokens(GetResidentPrivilegeLevelsFormat.EntityIDs))
+        list.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, sTokens(GetResidentPrivilegeLevelsFormat.EntityIDs))
 
         Dim out As New Dictionary(Of String, String)
 
@@ -1123,7 +1123,7 @@ Partial Public Class RequestFiller
         Dim list As New FinancialEntityList
         ' Max arrives in cents and is converted to currency units, so "2500" becomes 25. CDbl uses
         ' the current culture and throws on a non-numeric token.
-        list.DBFind(True, FinancialEntityList.DBFindEnum.None_507_Filter_List_Amount, (CDbl(sTokens(GetEntitiesBelowMaxFormat.Max)) / 100))
+        list.DBFind(True, FinancialEntityList.DBFindEnum.ResidentsWithBalanceBelow, (CDbl(sTokens(GetEntitiesBelowMaxFormat.Max)) / 100))
 
         Dim out As New List(Of String)
 
@@ -1140,7 +1140,7 @@ Partial Public Class RequestFiller
         Dim list As New FinancialEntityList
         ' The restriction ID comes from the ATMFlagRestrictionID setting, not from the request, so
         ' every caller gets the same list.
-        list.DBFind(False, FinancialEntityList.DBFindEnum.All_Flagged_Against_Restriction_112, GlobalSettings.UserOptions.ATMFlagRestrictionID)
+        list.DBFind(False, FinancialEntityList.DBFindEnum.WithRestrictionIDManAssigned, GlobalSettings.UserOptions.ATMFlagRestrictionID)
 
         Dim out As New List(Of String)
 

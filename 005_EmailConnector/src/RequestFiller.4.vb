@@ -31,7 +31,7 @@ Partial Public Class RequestFiller
         Try
             'Unique check of GiftCardFund
             Dim GiftCardFundList = New FinancialEntityList
-            GiftCardFundList.DBFind(True, FinancialEntityList.DBFindEnum.FindByEntityID, GlobalSettings.UserOptions.GiftCardEntityID(""))
+            GiftCardFundList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, GlobalSettings.UserOptions.GiftCardEntityID(""))
 
             If GiftCardFundList.Count > 0 Then
                 Dim GiftCardFund As FinancialEntity = GiftCardFundList(0)
@@ -210,7 +210,7 @@ Partial Public Class RequestFiller
         Dim fl As New FinancialEntityList
 
         Dim sbResponse As New StringBuilder()
-        fl.DBFind(True, FinancialEntityList.DBFindEnum.FindByGUID, sTokens(4))
+        fl.DBFind(True, FinancialEntityList.DBFindEnum.ByGUID, sTokens(4))
 
         Dim resident As FinancialEntity = fl(0)
 
@@ -235,7 +235,7 @@ Partial Public Class RequestFiller
             For Each p As Product In products
                 If p.IsActive Then
                     setQtyResponse = New SetQuantityResponse()
-                    Dim CustomerPrice As ProductPrice = resCustPrices.Find(ProductPriceList.FindEnum.FindByProductID, p.ProductID)
+                    Dim CustomerPrice As ProductPrice = resCustPrices.Find(ProductPriceList.FindEnum.ByProductID, p.ProductID)
                     avail = resCheck.Check(p, CustomerPrice, 1, setQtyResponse, indigent)
                     If (setQtyResponse.Type = SetQuantityResponse.SetQuantityResponseType.MaxPerDayReached _
                         OrElse setQtyResponse.Type = SetQuantityResponse.SetQuantityResponseType.TotalOrdersCountExceedTotalOrdersMax _
@@ -276,7 +276,7 @@ Partial Public Class RequestFiller
         End If
         Dim pc As ProductPrice
         For Each p In pl
-            pc = prices.Find(ProductPriceList.FindEnum.FindByProductID, p.ProductID)
+            pc = prices.Find(ProductPriceList.FindEnum.ByProductID, p.ProductID)
             If pc.IsActive Then
                 Dim tmpRow As DataRow = dsProducts.Tables("Products").NewRow()
                 tmpRow("ProductCode") = p.OrderCode
@@ -383,7 +383,7 @@ Partial Public Class RequestFiller
 
                         If trant2.BillType = Transaction.BillTypeEnum.BondPayback Then ' bond payment
                             Dim bl As New FinancialEntityList
-                            bl.DBFind(True, FinancialEntityList.DBFindEnum.FindByEntityID, trant2.SecEntityID)
+                            bl.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, trant2.SecEntityID)
                             display2 = trant2.DatePosted.ToLongDateString() & " ;; " & tlisttype & " ;; " & trant2.DisplayAdjustAmount(ent2) & " ;; " & " Bond Payment to " & bl(0).DisplayName & balance
                         Else
                             display2 = trant2.DatePosted.ToLongDateString() & " ;; " & tlisttype & " ;; " & trant2.DisplayAdjustAmount(ent2) & " ;; " & trant2.DisplayComment(ent2.EntityID) & balance
@@ -400,7 +400,7 @@ Partial Public Class RequestFiller
                         End If
                     ElseIf trant2.Type = Transaction.TransactionType.Deposit Then
                         Dim CashDrawers As New CashDrawerList
-                        CashDrawers.DBFind(CashDrawerList.DBFindEnum.FindByID, trant2.CashDrawerID)
+                        CashDrawers.DBFind(CashDrawerList.DBFindEnum.ByID, trant2.CashDrawerID)
                         display2 = trant2.DatePosted.ToLongDateString() & " ;; " & tlisttype & " ;; " & trant2.DisplayAdjustAmount(ent2)
                         If CashDrawers.Count > 0 Then
                             If Not CashDrawers(0).IsKiosk Then display2 &= " ;; " & trant2.DisplayComment(ent2.EntityID)
@@ -408,7 +408,7 @@ Partial Public Class RequestFiller
                     Else
                         If trant2.BillType = Transaction.BillTypeEnum.BondPayback Then 'bond payment
                             Dim bl As New FinancialEntityList
-                            bl.DBFind(True, FinancialEntityList.DBFindEnum.FindByEntityID, trant2.SecEntityID)
+                            bl.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, trant2.SecEntityID)
                             display2 = trant2.DatePosted.ToLongDateString() & " ;; " & tlisttype & " ;; " & trant2.DisplayAdjustAmount(ent2) & " ;; " & " Bond Payment to " & bl(0).DisplayName
                         Else
                             display2 = trant2.DatePosted.ToLongDateString() & " ;; " & tlisttype & " ;; " & trant2.DisplayAdjustAmount(ent2) & " ;; " & trant2.DisplayComment(ent2.EntityID)
@@ -446,10 +446,10 @@ Partial Public Class RequestFiller
             trans2.DBFind(TransactionList.DBFindEnum.FindByNotVoidedAtThisLockdown, ent2.EntityID, 0, DateTime.Today.Subtract(TimeSpan.FromDays(30)), DateTime.Now)
         Else
             trans2.DBFind(True, TransactionList.DBFindEnum.FindByParentTransactions, ent2.EntityID)
-            trans2.DBFind(False, TransactionList.DBFindEnum.FindByIDList, trans2.BuildTransactionIDList())
+            trans2.DBFind(False, TransactionList.DBFindEnum.TransactionIDInList, trans2.BuildTransactionIDList())
         End If
 
-        cl.DBFind(CashDrawerList.DBFindEnum.FindAll, Nothing)
+        cl.DBFind(CashDrawerList.DBFindEnum.All, Nothing)
 
         If trans2.Count > 0 Then
             For Each trant2 In trans2

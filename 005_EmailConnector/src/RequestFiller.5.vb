@@ -223,7 +223,7 @@ Partial Public Class RequestFiller
                                                       False, taxAmt)
 
                     'log it
-                    modMisc.EventLogEntry(Me.GetType, "OrderPhoneTimeCalled and processed for transaction " & transid, EventLogType.Success)
+                    modMisc.EventLogEntry(Me.GetType, "OrderPhoneTimeCalled and processed for transaction " & transid, EventLogType.Information)
                 Else
                     ' With no sales tax on the fund, the raw amount is billed with no fee
                     ' adjustment.
@@ -242,7 +242,7 @@ Partial Public Class RequestFiller
                                            False)
 
                     'log it
-                    modMisc.EventLogEntry(Me.GetType, "OrderPhoneTimeCalled and processed for transaction " & transid, EventLogType.Success)
+                    modMisc.EventLogEntry(Me.GetType, "OrderPhoneTimeCalled and processed for transaction " & transid, EventLogType.Information)
                 End If
             Catch dbpEx As TransactionProtectedException
                 returnValue = "DupeProt"
@@ -411,7 +411,7 @@ Partial Public Class RequestFiller
                                            True, 0, True, False)
 
                     'log it
-                    modMisc.EventLogEntry(Me.GetType, "OrderPhoneTimeCalled and processed for transaction " & transid, EventLogType.Success)
+                    modMisc.EventLogEntry(Me.GetType, "OrderPhoneTimeCalled and processed for transaction " & transid, EventLogType.Information)
                 Catch nsfEx As NSFException
                     returnValue = "NSF"
                 Catch ex As Exception
@@ -505,7 +505,7 @@ Partial Public Class RequestFiller
             Catch ex As Exception
                 ' An unparsable GUID is logged and billing continues with no unique reference, so
                 ' no duplicate check is done for that request.
-                EventLogEntry(GetType(RequestProcessor), String.Concat("Failed to parse email bill guid: ", sTokens(7)), EventLogType.Error)
+                EventLogEntry(GetType(RequestFiller), String.Concat("Failed to parse email bill guid: ", sTokens(7)), EventLogType.Error)
             End Try
         End If
 
@@ -583,7 +583,7 @@ Partial Public Class RequestFiller
 
         Dim transferList As New TransactionList
         If resultCode = EmailBillResultCodes.Success Then
-            transferList.DBFind(True, TransactionList.DBFindEnum.FindByTransaction, transId)
+            transferList.DBFind(True, TransactionList.DBFindEnum.TransactionByID, transId)
             If transferList.Count > 0 Then
                 transferRecord = transferList(0)
             End If
@@ -648,7 +648,7 @@ Partial Public Class RequestFiller
 
                 Dim newRow As DataRow = result.Tables("Orders").NewRow()
 
-                Dim price As ProductPrice = Globals.GlobalSettings.GetCustomerPrices(preorder.CustomerSiteID).Find(ProductPriceList.FindEnum.FindByProduct, preorder.ProductID)
+                Dim price As ProductPrice = Globals.GlobalSettings.GetCustomerPrices(preorder.CustomerSiteID).Find(ProductPriceList.FindEnum.ByProductID, preorder.ProductID)
 
                 Dim preorderTax As Long = 0
                 Dim ItemCount As Integer = 0

@@ -100,7 +100,7 @@ Partial Public Class RequestFiller
         Dim resident As FinancialEntity = FindEntity(sTokens(4))
         Dim bonds As New TransactionList
         bonds.DBFind(True, _
-            TransactionList.DBFindEnum.LoadBondsFromEntityID, _
+            TransactionList.DBFindEnum.BondsByEntityID, _
             resident.EntityID)
         Dim nBondAmount As Integer = 0
         bonds.LoadDetailList()
@@ -124,7 +124,7 @@ Partial Public Class RequestFiller
         Dim bonds As New TransactionList
         If Not resident Is Nothing Then
             bonds.DBFind(True, _
-                TransactionList.DBFindEnum.LoadBondsFromEntityID, _
+                TransactionList.DBFindEnum.BondsByEntityID, _
                 resident.EntityID)
             bonds.LoadDetailList()
             bonds.ActivateFilter(, "DatePosted ASC")
@@ -234,7 +234,7 @@ Partial Public Class RequestFiller
 
     Private Function FindEntityByGUID(ByVal ResidentGUID As String) As FinancialEntity
         Dim ents As New FinancialEntityList
-        ents.DBFind(False, FinancialEntityList.DBFindEnum.EntityGUID, ResidentGUID)
+        ents.DBFind(False, FinancialEntityList.DBFindEnum.ByGUID, ResidentGUID)
         If ents.Count > 0 Then
             Return ents(0)
         Else
@@ -248,13 +248,13 @@ Partial Public Class RequestFiller
 
         If GlobalSettings.UserOptions.UsePhoneOrderID = False Then
             ents.DBFind(True, _
-                FinancialEntityList.DBFindEnum.SelectByUniqueOrderID, _
+                FinancialEntityList.DBFindEnum.ResidentIDString, _
                 ResidentID)
         Else
             If Not ResidentID Is Nothing Then
                 If ResidentID.Length > 0 Then
                     ents.DBFind(True, _
-                        FinancialEntityList.DBFindEnum.EntityPhoneOrderID, _
+                        FinancialEntityList.DBFindEnum.ByPhoneOrderID, _
                         ResidentID)
                 End If
             End If
@@ -333,7 +333,7 @@ Partial Public Class RequestFiller
 
                 If nTransactionID <> 0 Then
                     Dim newTrans As New TransactionList
-                    newTrans.DBFind(True, TransactionList.DBFindEnum.LoadByTransactionID, nTransactionID)
+                    newTrans.DBFind(True, TransactionList.DBFindEnum.TransactionByID, nTransactionID)
                     If newTrans.Count > 0 Then
                         'Success.
                         trans = newTrans.Item(0)
@@ -350,7 +350,7 @@ Partial Public Class RequestFiller
                     EventLogEntry(Me.GetType(), "Smart Card not valid for load", EventLogType.Error)
                 End If
             Catch ex As NSFException
-                loadStatus = ISmartCard.LoadCardStatusEnum.NotEnoughFunds
+                loadStatus = ISmartCard.LoadCardStatusEnum.NSF
                 EventLogEntry(Me.GetType(), "ProcessLoadCard: Resident " & SourceResident.DisplayNameID() & _
                     " does not have enough funds to cover the transaction.", EventLogType.Information)
             Catch ex As Exception
@@ -401,7 +401,7 @@ Partial Public Class RequestFiller
                         'Now find the detail record.
                         Dim details As New TransactionDetailList
                         details.DBFind(True, _
-                                       TransactionDetailList.DBFindEnum.LoadByTransactionID, _
+                                       TransactionDetailList.DBFindEnum.ByTransactionID, _
                                        trans.TransactionID)
                         If details.Count = 0 Then
                             'Cant find the detail.
@@ -465,7 +465,7 @@ Partial Public Class RequestFiller
         If timedProductFund Is Nothing Then Throw New Exception("No Timed Product Fund Specified")
 
         Dim residents As New FinancialEntityList
-        residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityGUID, sTokens(4))
+        residents.DBFind(True, FinancialEntityList.DBFindEnum.ByGUID, sTokens(4))
 
         If residents.Count = 0 Then Throw New Exception("Could not find resident with ID " & sTokens(4))
         Dim resident As FinancialEntity = residents(0)
@@ -527,7 +527,7 @@ Partial Public Class RequestFiller
         Dim trans As New TransactionList
         Dim resultTrans As Transaction = Nothing
         If result = GoldPassBillResultCodes.Success Then
-            trans.DBFind(True, TransactionList.DBFindEnum.LoadByTransactionID, transID)
+            trans.DBFind(True, TransactionList.DBFindEnum.TransactionByID, transID)
             If trans.Count > 0 Then resultTrans = trans(0)
         End If
 

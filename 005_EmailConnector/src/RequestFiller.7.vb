@@ -3,16 +3,6 @@ Imports libLockdown
 Imports System.Text
 
 Partial Public Class RequestFiller
-    ''' <summary>
-    ''' These values go back to the caller as integers in the reply, so they must not be renumbered.
-    ''' </summary>
-    Private Enum GoldPassBillResultCodes
-        Success = 0
-        InsufficientBalance = 1
-        InvalidInput = 2
-        Failure = 3
-    End Enum
-
 
     ''' <summary>
     ''' Tokens are 4 resident ID, 5 refund amount, 6 refund GUID and 7 bill GUID. It throws if no
@@ -30,7 +20,7 @@ Partial Public Class RequestFiller
         End If
 
         Dim MyEntities As New FinancialEntityList
-        MyEntities.DBFind(True, FinancialEntityList.DBFindEnum.FindEntityByResidentID, CType(sTokens(4), Object))
+        MyEntities.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, CType(sTokens(4), Object))
         If MyEntities.Count = 0 Then
             Throw New Exception("Could not find resident with ID " & sTokens(4))
         End If
@@ -79,7 +69,7 @@ Partial Public Class RequestFiller
             ' so a resent request never posts a second credit. Lookups use the "N" format, which
             ' is 32 hex digits without hyphens.
             Dim refundList As New TransactionList
-            refundList.DBFind(True, TransactionList.DBFindEnum.FindByGuidRef, refundGuidString)
+            refundList.DBFind(True, TransactionList.DBFindEnum.TransactionByGUIDReference, refundGuidString)
             If refundList.Count > 0 Then
                 refundID = refundList(0).TransactionID()
                 featureEnabled = True
@@ -96,7 +86,7 @@ Partial Public Class RequestFiller
             If billGuidString IsNot Nothing AndAlso billGuidString.Length > 0 Then
                 Dim billList As TransactionList
                 billList = New TransactionList
-                billList.DBFind(True, TransactionList.DBFindEnum.FindByGuidRef, billGuidString)
+                billList.DBFind(True, TransactionList.DBFindEnum.TransactionByGUIDReference, billGuidString)
                 If billList.Count > 0 Then billTransaction = billList.Item(0)
 
                 If IsNothing(billTransaction) = False Then
@@ -149,7 +139,7 @@ Partial Public Class RequestFiller
         ' The refund is reloaded by ID so the reply carries the GUID reference stored on the
         ' posted transaction.
         If resultCodes = GoldPassBillResultCodes.Success Then
-            transList.DBFind(True, TransactionList.DBFindEnum.FindByTransactionId, refundID)
+            transList.DBFind(True, TransactionList.DBFindEnum.TransactionByID, refundID)
             If transList.Count > 0 Then
                 refundedTransaction = transList.Item(0)
             End If
@@ -258,7 +248,7 @@ Partial Public Class RequestFiller
 
                     discretionaryAmount = billingFund.MinDiscretionaryBalance
 
-                    residentEntityList.DBFind(True, FinancialEntityList.DBFindEnum.FindEntityByGUIDRef, sTokens(4))
+                    residentEntityList.DBFind(True, FinancialEntityList.DBFindEnum.ByGUID, sTokens(4))
 
                     If residentEntityList.Count > 0 Then
                         residentEntity = residentEntityList(0)
@@ -273,7 +263,7 @@ Partial Public Class RequestFiller
                                                         " because the Resident: " & residentEntity.ResidentIDString & " is not open.", EventLogType.Error)
                         Else
                             'check to make sure that there is not already finacial interface detail for the TransactionGUID sent. Make sure that the return success gets sent if it already exists.
-                            transList.DBFind(True, TransactionList.DBFindEnum.FindByGuidRef, sTokens(9))
+                            transList.DBFind(True, TransactionList.DBFindEnum.TransactionByGUIDReference, sTokens(9))
 
                             ' A transaction already stored under sTokens(9) means this request was
                             ' posted before. It then reports SUCCESS without posting again, so a
@@ -335,7 +325,7 @@ Partial Public Class RequestFiller
                                         ' detail keyed by sTokens(10), and the credit is applied
                                         ' to the first matching transaction.
                                         ifList.DBFind(True, InterfaceTransactionDetailList.DBFindEnum.FindByCalrevelTransactionID, sTokens(10), InterfaceTransactionDetail.InterfaceCodes.CalrevelRealTime)
-                                        transList.DBFind(True, TransactionList.DBFindEnum.FindByTransactionIdList, ifList.BuildTransIDList())
+                                        transList.DBFind(True, TransactionList.DBFindEnum.TransactionIDInList, ifList.BuildTransIDList())
                                         Try
                                             With transList.Item(0)
                                                 billTransactionID = .BillCredit(CType(transList.Item(0), Transaction), Nothing, CLng(sTokens(5)), 0, sTokens(6), 0, Date.Now, Date.Now, sTokens(9), True, True)
@@ -424,7 +414,7 @@ Partial Public Class RequestFiller
         'check to make sure that there is not already finacial interface detail for the TransactionGUID sent. Make sure that the return success gets sent if it already exists.
         Dim transList As New TransactionList
         Try
-            transList.DBFind(True, TransactionList.DBFindEnum.FindByGuidRef, sTokens(4))
+            transList.DBFind(True, TransactionList.DBFindEnum.TransactionByGUIDReference, sTokens(4))
 
             If transList.Count > 0 Then
                 success = True
@@ -439,26 +429,6 @@ Partial Public Class RequestFiller
     End Function
 
     ''' <summary>
-    ''' Values match the integer received in sTokens(7) of the posting list request.
-    ''' </summary>
-    Private Enum OrderFilterTypeEnum
-        All = 0
-        Allowance = 1
-        Family_Web_Packs = 2
-        Credits = 3
-    End Enum
-
-    ''' <summary>
-    ''' Values match the integer received in sTokens(5). Any other number matches no case and leaves
-    ''' no invoices, so rows go out with the invoice columns empty.
-    ''' </summary>
-    Private Enum OrderTypeEnum
-        CollectCommissary = 2
-        CollectCommissaryPack = 4
-        CollectCommissaryCredit = 5
-    End Enum
-
-    ''' <summary>
     ''' Tokens are 4 posting GUID reference and 5 order type. The reply is a Base64-serialized
     ''' DataSet with one "Postings" row per posting.
     ''' </summary>
@@ -469,7 +439,7 @@ Partial Public Class RequestFiller
 
         'Get Posting List
         Dim postings As New PostingList
-        postings.DBFind(True, PostingList.DBFindEnum.FindByGUIDRef, CType(sTokens(4), Object), Posting.Types.All)
+        postings.DBFind(True, PostingList.DBFindEnum.ByGuid, CType(sTokens(4), Object), Posting.Types.All)
 
         Dim invoices As New InvoiceList
         Dim orderType As OrderTypeEnum = CType(CInt(sTokens(5)), OrderTypeEnum)
@@ -509,7 +479,7 @@ Partial Public Class RequestFiller
             aRow("Status") = CInt(selectedPosting.Status)
             aRow("PostingType") = CInt(selectedPosting.Type)
 
-            selectedInvoice = invoices.Find(InvoiceList.FindTypeEnum.PostingID, selectedPosting.PostingID)
+            selectedInvoice = invoices.Find(InvoiceList.FindTypeEnum.ByPostingID, selectedPosting.PostingID)
             If Not IsNothing(selectedInvoice) Then
                 aRow("InvoiceNumber") = selectedInvoice.Reference
                 If Not selectedInvoice.IsCredit Then
@@ -589,7 +559,7 @@ Partial Public Class RequestFiller
             aRow("Status") = CInt(selectedPosting.Status)
             aRow("PostingType") = CInt(selectedPosting.Type)
 
-            selectedInvoice = invoices.Find(InvoiceList.FindTypeEnum.PostingID, selectedPosting.PostingID)
+            selectedInvoice = invoices.Find(InvoiceList.FindTypeEnum.ByPostingID, selectedPosting.PostingID)
             If Not IsNothing(selectedInvoice) Then
                 aRow("InvoiceNumber") = selectedInvoice.Reference
                 If Not selectedInvoice.IsCredit Then

@@ -22,17 +22,17 @@ Partial Public Class RequestFiller
 
         Select Case CType(sTokens(7), OrderFilterTypeEnum)
             Case OrderFilterTypeEnum.All
-                Invoices.DBFind(InvoiceList.DBFindEnum.Find_AllByInvoiceNumber, Postings.BuildList(PostingList.ListTypeEnum.List_PostingID), sTokens(4))
+                Invoices.DBFind(InvoiceList.DBFindEnum.Find_AllByInvoiceNumber, Postings.BuildList(PostingList.ListTypeEnum.PostingID), sTokens(4))
             Case OrderFilterTypeEnum.Allowance
-                Invoices.DBFind(InvoiceList.DBFindEnum.Find_AllowancesByInvoiceNumber, Postings.BuildList(PostingList.ListTypeEnum.List_PostingID), sTokens(4))
+                Invoices.DBFind(InvoiceList.DBFindEnum.Find_AllowancesByInvoiceNumber, Postings.BuildList(PostingList.ListTypeEnum.PostingID), sTokens(4))
             Case OrderFilterTypeEnum.Family_Web_Packs
-                Invoices.DBFind(InvoiceList.DBFindEnum.Find_OrdersByInvoiceNumber, Postings.BuildList(PostingList.ListTypeEnum.List_PostingID), sTokens(4))
+                Invoices.DBFind(InvoiceList.DBFindEnum.Find_OrdersByInvoiceNumber, Postings.BuildList(PostingList.ListTypeEnum.PostingID), sTokens(4))
             Case OrderFilterTypeEnum.Credits
-                Invoices.DBFind(InvoiceList.DBFindEnum.Find_CreditsByInvoiceNumber, Postings.BuildList(PostingList.ListTypeEnum.List_PostingID), sTokens(4))
+                Invoices.DBFind(InvoiceList.DBFindEnum.Find_CreditsByInvoiceNumber, Postings.BuildList(PostingList.ListTypeEnum.PostingID), sTokens(4))
         End Select
 
         Dim InvoiceDetails As New InvoiceDetailList
-        InvoiceDetails.DBFind(True, InvoiceDetailList.DBFindEnum.Find_InvoiceIDList, Invoices.BuildInvoiceIDList())
+        InvoiceDetails.DBFind(True, InvoiceDetailList.DBFindEnum.ByInvoiceIDList, Invoices.BuildInvoiceIDList())
 
         Dim filteredPostings As New PostingList()
         Postings.CopyInto(filteredPostings.BaseDataset, "PostingID IN " & Invoices.BuildPostingIDList(), DataViewRowState.CurrentRows)
@@ -59,7 +59,7 @@ Partial Public Class RequestFiller
             dr.Item("Status") = CInt(pst.Status)
             dr.Item("PostingType") = CInt(pst.Type)
 
-            Dim inv As Invoice = Invoices.Find(InvoiceList.FindTypeEnum.Find_PostingID, pst.PostingID)
+            Dim inv As Invoice = Invoices.Find(InvoiceList.FindTypeEnum.ByPostingID, pst.PostingID)
             If inv IsNot Nothing Then
                 dr.Item("InvoiceNumber") = inv.Reference
                 If Not inv.IsCredit Then
@@ -90,7 +90,7 @@ Partial Public Class RequestFiller
         Dim transactions As New TransactionList
         Dim currentTransaction As Transaction
         Dim e As New FinancialEntityList
-        e.DBFind(True, FinancialEntityList.DBFindEnum.Find_GuidRef, sTokens(4))
+        e.DBFind(True, FinancialEntityList.DBFindEnum.ByGUID, sTokens(4))
         Dim entity As FinancialEntity
         Dim ds As New DataSet
         ds.Tables.Add(New DataTable("Orders"))
@@ -109,9 +109,9 @@ Partial Public Class RequestFiller
             entity = e(0)
 
             details.InvoiceID = sTokens(5)
-            details.DBFind(True, InvoiceDetailList.DBFindEnum.Find_InvoiceID, entity.EntityID)
-            transactions.DBFind(True, TransactionList.DBFindEnum.Find_InvoiceIDListByEntityID, details.BuildIDList(InvoiceDetailList.BuildListTypeEnum.List_InvoiceID))
-            products.DBFind(True, ProductList.DBFindEnum.Find_ProductIDList, details.BuildIDList(InvoiceDetailList.BuildListTypeEnum.List_ProductID))
+            details.DBFind(True, InvoiceDetailList.DBFindEnum.ByInvoiceID, entity.EntityID)
+            transactions.DBFind(True, TransactionList.DBFindEnum.Find_InvoiceIDListByEntityID, details.BuildIDList(InvoiceDetailList.BuildListTypeEnum.InvoiceID))
+            products.DBFind(True, ProductList.DBFindEnum.Find_ProductIDList, details.BuildIDList(InvoiceDetailList.BuildListTypeEnum.ProductID))
 
             For Each currentDetail In details
                 If currentTransaction Is Nothing OrElse currentTransaction.InvoiceID <> currentDetail.InvoiceID Then
@@ -160,7 +160,7 @@ Partial Public Class RequestFiller
         Dim code As String = sTokens(4)
 
         If code.Length > 0 Then
-            users.DBFind(UserList.DBFindEnum.Find_UserBadge, code)
+            users.DBFind(UserList.DBFindEnum.ByBarcode, code)
         End If
         For Each u As User In users
             If u.IsActive Then
@@ -182,7 +182,7 @@ Partial Public Class RequestFiller
         ds.Tables("Orders").Columns.Add("EntityGUID")
 
         Dim entities As New FinancialEntityList
-        entities.DBFind(True, FinancialEntityList.DBFindEnum.Find_GuidRef, sTokens(4), Nothing, False)
+        entities.DBFind(True, FinancialEntityList.DBFindEnum.ByGUID, sTokens(4), Nothing, False)
 
         If entities.Count > 0 Then
             Dim invoicedetails As New ResidentInvoiceDetailList
@@ -213,10 +213,10 @@ Partial Public Class RequestFiller
         Dim entities As New FinancialEntityList
         Dim invoices As New InvoiceList
         Dim details As New InvoiceDetailList
-        users.DBFind(UserList.DBFindEnum.Find_All, 0)
+        users.DBFind(UserList.DBFindEnum.AllUsers, 0)
         entities.DBFind(True, FinancialEntityList.DBFindEnum.Find_AllWithAccountsByGroup, FinancialEntity.EntityGroupEnum.Resident, Nothing, False)
         invoices.DBFind(InvoiceList.DBFindEnum.Find_AllByDetailIDList, sTokens(4), False)
-        details.DBFind(True, InvoiceDetailList.DBFindEnum.Find_InvoiceIDList, invoices.BuildInvoiceIDList())
+        details.DBFind(True, InvoiceDetailList.DBFindEnum.ByInvoiceIDList, invoices.BuildInvoiceIDList())
         Dim residentDetails As New ResidentInvoiceDetailList
         residentDetails.DBFind(True, ResidentInvoiceDetailList.DBFind1Enum.Find_EntityIDListGTLT, entities.BuildEntityIDListString())
 
@@ -227,10 +227,10 @@ Partial Public Class RequestFiller
         Dim InvoiceDetailIDList As New ArrayList
 
         For Each row In ds.Tables("Orders").Rows
-            Dim e As FinancialEntity = entities.Find(FinancialEntityList.FindEnum.Find_ResidentGuidRef, row.Item("ResidentGUID"))
+            Dim e As FinancialEntity = entities.Find(FinancialEntityList.FindEnum.ByGUID, row.Item("ResidentGUID"))
             Dim i As Invoice = invoices.Find(row.Item("InvoiceID"))
 
-            Dim invoicedetail As InvoiceDetail = details.Find(InvoiceDetailList.FindTypeEnum.Find_InvoiceDetailID, row.Item("InvoiceDetailID"))
+            Dim invoicedetail As InvoiceDetail = details.Find(InvoiceDetailList.FindTypeEnum.InvoiceDetailID, row.Item("InvoiceDetailID"))
             Dim user As User = Nothing
             Dim riDetail As ResidentInvoiceDetail = Nothing
 
@@ -254,7 +254,7 @@ Partial Public Class RequestFiller
                 invoicedetail.DBUpdate(Nothing)
                 If InvoiceDetailIDList.Contains(riDetail.ResidentInvoiceDetailID) = False Then
                     If row.Item("UserCode") IsNot Nothing AndAlso CStr(row.Item("UserCode")).Length > 0 Then
-                        user = users.Find(UserList.FindEnum.Find_UserBadge, row.Item("UserCode"))
+                        user = users.Find(UserList.FindEnum.ByBarcode, row.Item("UserCode"))
                     End If
                     riDetail.DateConfirmed = CDate(row.Item("DateConfirmed"))
 
@@ -361,7 +361,7 @@ Partial Public Class RequestFiller
                         Dim existing As Boolean = False
                         newPIN = NextSecureNumber(100000, 999999)
                         Do Until existing = True
-                            ent.DBFind(True, FinancialEntityList.DBFindEnum.Find_PhonePIN, newPIN)
+                            ent.DBFind(True, FinancialEntityList.DBFindEnum.ByPhoneID, newPIN)
                             If ent.Count = 0 Then
                                 existing = True
                             Else
@@ -387,7 +387,7 @@ Partial Public Class RequestFiller
                         Dim existing As Boolean = False
                         newPIN = NextSecureNumber(100000, 999999)
                         Do Until existing = True
-                            ent.DBFind(True, FinancialEntityList.DBFindEnum.Find_PhonePIN, newPIN)
+                            ent.DBFind(True, FinancialEntityList.DBFindEnum.ByPhoneID, newPIN)
                             If ent.Count = 0 Then
                                 existing = True
                             Else
@@ -504,7 +504,7 @@ Partial Public Class RequestFiller
     Public Function ProcessGetFacilityRestrictions(ByVal sTokens() As String) As String
         Dim restrictionResp As New System.Text.StringBuilder()
         Dim restrictions As RestrictionList = New RestrictionList()
-        restrictions.dbfind(RestrictionList.DBFindEnum.Find_All, 0)
+        restrictions.dbfind(RestrictionList.DBFindEnum.All, 0)
         restrictions.ActivateFilter("", "Name ASC", DataViewRowState.CurrentRows)
         For Each resident As Restriction In restrictions
             restrictionResp.Append("{")

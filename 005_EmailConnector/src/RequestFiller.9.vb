@@ -23,7 +23,7 @@ Partial Public Class RequestFiller
 
         If sTokens.Length = 5 Then
             'Get all restriction id's with this entity manually assigned
-            lRestrictionList.dbfind(RestrictionList.DBFindEnum.dbfeAll, 0)
+            lRestrictionList.dbfind(RestrictionList.DBFindEnum.All, 0)
             lAssignmentList.DBFind(RestrictionAssignmentList.DBFindEnum.dbfRestrictionsForEntity, lEntity.EntityID)
             For Each lAssignment In lAssignmentList
                 lRestriction = lRestrictionList.Find(lAssignment.RestrictionID)
@@ -57,7 +57,7 @@ Partial Public Class RequestFiller
             ' List.Sort is not stable, so equal priorities come back in no fixed order.
             Dim lRestrictionsWithPriority As New List(Of Restriction)
             'Get all restriction id's with this entity manually assigned
-            lRestrictionList.dbfind(RestrictionList.DBFindEnum.dbfeAll, 0)
+            lRestrictionList.dbfind(RestrictionList.DBFindEnum.All, 0)
             lAssignmentList.DBFind(RestrictionAssignmentList.DBFindEnum.dbfRestrictionsForEntity, lEntity.EntityID)
             For Each lAssignment In lAssignmentList
                 lRestriction = lRestrictionList.Find(lAssignment.RestrictionID)
@@ -253,7 +253,7 @@ Partial Public Class RequestFiller
 
             'Find the resident
             lEntityList = New FinancialEntityList
-            lEntityList.DBFind(True, FinancialEntityList.DBFindEnum.dbGUIDRef, sTokens(4))
+            lEntityList.DBFind(True, FinancialEntityList.DBFindEnum.ByGUID, sTokens(4))
             If lEntityList.Count = 0 Then
                 errorMessage = "Could not find resident with ID " & sTokens(4)
                 Throw New Exception("Could not find resident with ID " & sTokens(4))
@@ -302,7 +302,7 @@ Partial Public Class RequestFiller
             Dim billId As Integer = 0
             If Not commandGUIDString Is Nothing AndAlso commandGUIDString.Length > 0 Then
                 Dim lFoundTransList As New TransactionList
-                lFoundTransList.DBFind(True, TransactionList.DBFindEnum.dbfGUID, commandGUIDString)
+                lFoundTransList.DBFind(True, TransactionList.DBFindEnum.TransactionByGUIDReference, commandGUIDString)
                 ' A transaction already carrying this GUID means the request is a repeat. It
                 ' returns Success with the earlier bill instead of billing again.
                 If lFoundTransList.Count > 0 Then
@@ -344,7 +344,7 @@ Partial Public Class RequestFiller
             If returnCode = WorkflowBillResultCodes.Success Then
                 ' The bill is reread by ID to get its GUIDReference. If it is not found, the GUID
                 ' field stays empty even though the code is Success.
-                lTransList.DBFind(True, TransactionList.DBFindEnum.dbTansIDEqual, billId)
+                lTransList.DBFind(True, TransactionList.DBFindEnum.TransactionByID, billId)
                 If lTransList.Count > 0 Then
                     lTransaction = lTransList(0)
                 End If
@@ -475,7 +475,7 @@ Partial Public Class RequestFiller
         Try
             result = VendingMachine.VendRequest(sTokens(4), sTokens(5), sTokens(6), CInt(sTokens(7)), receiptBarcode)
         Catch exNSF As NSFException
-            result = VendingMachine.VendProductResponseEnum.InsufficientFunds
+            result = VendingMachine.VendProductResponseEnum.NSF
         Catch ex As Exception
             EventLogEntry(Me.GetType, "Vend Product failure: " & ex.ToString, EventLogType.Error)
         End Try
@@ -551,7 +551,7 @@ Partial Public Class RequestFiller
             End If
 
             Dim linkList As New CommunicationLinkList
-            linkList.DBFind(True, CommunicationLinkList.DBFindEnum.dbCommLinkKeyID, resident.EntityID)
+            linkList.DBFind(True, CommunicationLinkList.DBFindEnum.ByCommunicationLinkID, resident.EntityID)
 
             If linkList.Count = 0 Then
                 Return result
@@ -560,7 +560,7 @@ Partial Public Class RequestFiller
             Dim contactIds As String = linkList.BuildContactIDList()
 
             Dim lContactList As New ContactList
-            lContactList.DBFind(True, ContactList.DBFindEnum.dbContactID, contactIds)
+            lContactList.DBFind(True, ContactList.DBFindEnum.ByID, contactIds)
 
             If lContactList.Count = 0 Then
                 Return result

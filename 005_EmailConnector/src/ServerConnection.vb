@@ -146,7 +146,7 @@ Public Class ServerConnection
                 _timServerReconnect.Enabled = True
             End If
         Catch ex As Exception
-            EventLogEntry("Error on Startup: " & ex.Message, EventLogType.Critical)
+            EventLogEntry("Error on Startup: " & ex.Message, EventLogType.Error)
         End Try
     End Sub
 
@@ -184,8 +184,8 @@ Public Class ServerConnection
                     End If
 
                     If Not DB.LoginUser(CurrentSite, Globals.GlobalSettings.StationConfig.ServiceUserName, "<service-user-password>") Then
-                        retval = False
-                        EventLogEntry("Lockdown Login Failure", EventLogType.Critical)
+                        EventLogEntry("Lockdown Login Failure", EventLogType.Error)
+                        Return False
                     End If
                 End If
 
@@ -193,7 +193,7 @@ Public Class ServerConnection
             End SyncLock
             retval = True
         Catch ex As Exception
-            EventLogEntry("Failed to connect to SQL Server: " & ex.ToString, EventLogType.Critical)
+            EventLogEntry("Failed to connect to SQL Server: " & ex.ToString, EventLogType.Error)
             retval = False
         End Try
 
@@ -235,9 +235,9 @@ Public Class ServerConnection
             Return True
         Catch ex As Exception
             If String.IsNullOrEmpty(_IpConnection) = False Then
-                EventLogEntry("Failed to connect to server VM#" & _IpConnection & " : " & ex.Message, EventLogType.Critical)
+                EventLogEntry("Failed to connect to server VM#" & _IpConnection & " : " & ex.Message, EventLogType.Error)
             Else
-                EventLogEntry("Failed to connect to server : " & ex.Message, EventLogType.Critical)
+                EventLogEntry("Failed to connect to server : " & ex.Message, EventLogType.Error)
             End If
 
             Return False
@@ -328,7 +328,7 @@ Public Class ServerConnection
                     End If
                 End If
             Catch ex As Exception
-                EventLogEntry("FillRequests error: " & ex.Message, EventLogType.Critical)
+                EventLogEntry("FillRequests error: " & ex.Message, EventLogType.Error)
 
                 ' SQL errors back off for 5 seconds before the next pass.
                 If TypeOf ex Is SqlClient.SqlException Then
@@ -353,7 +353,7 @@ Public Class ServerConnection
 
                 'If _LogEventsInsteadOfEventViewer or can't write to Window's event viewer then log a file
                 If Globals.GlobalSettings.UserOptions.LogEventsInsteadOfEventViewer Then
-                    Dim log As New DiagnosticLog(DiagnosticLog.Source.LockdownEventsLog, False)
+                    Dim log As New DiagnosticLog(DiagnosticLog.Source.Lockdown, False)
                     log.LogFolder = Globals.GlobalSettings.UserOptions.LogEventFolder
                     log.WriteEntry(Message)
                 Else
@@ -504,7 +504,7 @@ Public Class ServerConnection
                     n = 0
                 End If
             Catch ex As Exception
-                EventLogEntry("Error in server reconnect: " & ex.ToString, EventLogType.Critical)
+                EventLogEntry("Error in server reconnect: " & ex.ToString, EventLogType.Error)
             Finally
                 _ProcessingDBReconnect = False
             End Try
@@ -525,7 +525,7 @@ Public Class ServerConnection
             If _WatchdogMessageSent = True Then
                 'Watchdog message already sent
                 If String.Compare(_WatchdogGUID, _ReturnGUID) <> 0 Then
-                    EventLogEntry("Watchdog message not received.  Reconnecting.", EventLogType.Critical)
+                    EventLogEntry("Watchdog message not received.  Reconnecting.", EventLogType.Error)
                     'Restart Connection
                     If Not ListenerThread Is Nothing Then
                         ListenerThread.Abort()
@@ -572,7 +572,7 @@ Public Class ServerConnection
                 _WatchdogMessageSent = True
             End If
         Catch ex As Exception
-            EventLogEntry("Watchdog error: " & ex.ToString, EventLogType.Critical)
+            EventLogEntry("Watchdog error: " & ex.ToString, EventLogType.Error)
         End Try
     End Sub
 

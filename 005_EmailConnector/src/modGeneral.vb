@@ -19,9 +19,9 @@ Module modGeneral
                     Log4NetLog.Warn(Message)
                 Case libLockdown.EventLogType.Information
                     Log4NetLog.Info(Message)
-                Case libLockdown.EventLogType.AuditFailure
+                Case libLockdown.EventLogType.FailureAudit
                     Log4NetLog.Error(Message)
-                Case libLockdown.EventLogType.AuditSuccess
+                Case libLockdown.EventLogType.SuccessAudit
                     Log4NetLog.Info(Message)
                 Case libLockdown.EventLogType.Debug
                     Log4NetLog.Debug(Message)

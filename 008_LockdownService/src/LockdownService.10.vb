@@ -108,11 +108,11 @@ Partial Public Class LockdownService
     Private Sub AutoPostingSystemElection(ByVal PostingRestrictions As RestrictionList)
         System.Diagnostics.Debug.WriteLine("THE ELECTION HAS BEGUN! " & _User)
 
-        If Globals.GlobalSettings.UserOptions.IXVELIOBalanceImportEnabled OrElse (Globals.GlobalSettings.UserOptions.CurrentLANDAVELInterface = TFFileIOBase.Interfaces.SodexhoIXVELIO AndAlso Globals.GlobalSettings.UserOptions.BlockPostingUntilBalanceImport) Then
+        If Globals.GlobalSettings.UserOptions.IXVELIOBalanceImportEnabled OrElse (Globals.GlobalSettings.UserOptions.CurrentLANDAVELInterface = TFFileIOBase.Interfaces.IXVELIO AndAlso Globals.GlobalSettings.UserOptions.BlockPostingUntilBalanceImport) Then
             System.Diagnostics.Debug.WriteLine("Entering IXVELIO AutoPost Balance Check")
 
             Dim AllInvoices As New InvoiceList
-            AllInvoices.DBFind(InvoiceList.DBFindEnum.ByCustomerSiteID, Globals.GlobalSettings.OnsiteCustomer.EntityID)
+            AllInvoices.DBFind(InvoiceList.DBFindEnum.AllByCustomerSiteID, Globals.GlobalSettings.OnsiteCustomer.EntityID)
             Dim IXVELIOLastInvoice As Invoice
             If AllInvoices.Count > 0 Then
                 IXVELIOLastInvoice = AllInvoices(0)
@@ -161,7 +161,7 @@ Partial Public Class LockdownService
         End If
 
         Try
-            LogToLog4Net("Attempting to post orders", EventLogType.ServiceInformation, Log4NetLog)
+            LogToLog4Net("Attempting to post orders", EventLogType.Information, Log4NetLog)
             If PostingRestrictions.Count > 0 AndAlso Globals.GlobalSettings.UserOptions.ScheduledOrderPosting = True Then 'If the options are set to schedule rather than autopost, post orders based on the restrictions.
 
                 System.Diagnostics.Debug.WriteLine("Scheduled Posting orders for " & _User)
@@ -176,7 +176,7 @@ Partial Public Class LockdownService
                     Next
 
                 Catch ex As Exception
-                    EventLogEntry(ex.ToString, EventLogType.ServiceError)
+                    EventLogEntry(ex.ToString, EventLogType.Error)
                 End Try
             Else
                 System.Diagnostics.Debug.WriteLine("Auto Posting orders for " & _User)
@@ -187,7 +187,7 @@ Partial Public Class LockdownService
                 Try
                     FinancialEntity.InvoiceAllOrders(Globals.GlobalSettings.Database, "", False, DateTime.Now, DateTime.Now, True, True, newSeparationSetting, False, False, Nothing, Nothing)
                 Catch ex As Exception
-                    EventLogEntry(ex.ToString, EventLogType.ServiceError)
+                    EventLogEntry(ex.ToString, EventLogType.Error)
                 End Try
 
                 ' When onsite and offsite are posted separately, a second call runs with the flags
@@ -197,7 +197,7 @@ Partial Public Class LockdownService
                     Try
                         FinancialEntity.InvoiceAllOrders(Globals.GlobalSettings.Database, "", False, DateTime.Now, DateTime.Now, True, newSeparationSetting, True, False, False, Nothing, Nothing)
                     Catch ex As Exception
-                        EventLogEntry(ex.ToString, EventLogType.ServiceError)
+                        EventLogEntry(ex.ToString, EventLogType.Error)
                     End Try
                 End If
 
@@ -215,7 +215,7 @@ Partial Public Class LockdownService
             End If
         Catch ex As Exception
             ' Only the message is logged here; inner posting errors are logged in full above.
-            EventLogEntry("AutoPosting Error: " & ex.Message, EventLogType.ServiceError)
+            EventLogEntry("AutoPosting Error: " & ex.Message, EventLogType.Error)
         End Try
     End Sub
 
@@ -303,9 +303,43 @@ Partial Public Class LockdownService
 
                 End If
             Catch ex As Exception
-                EventLogEntry("Western Union Resident export error: " & ex.ToString, EventLogType.ServiceError)
+                EventLogEntry("Western Union Resident export error: " & ex.ToString, EventLogType.Error)
             End Try
         End If
+    End Sub
+
+    ''' <summary>
+    ''' The automatic form of the main program's "LCP LANDAVEL Import": once a day, while the Quaneren
+    ''' interface is current, today's resident file (named like *29-Aug-2011.txt) is imported from
+    ''' the import folder and moved to Archive. A file that fails goes to Failures and the error is
+    ''' mailed to the Quaneren error address.
+    ''' </summary>
+    Private Sub PerformLANDAVELImport()
+        If Globals.GlobalSettings.UserOptions.CurrentLANDAVELInterface <> TFFileIOBase.Interfaces.QuanerenLANDAVEL _
+            OrElse Globals.GlobalSettings.UserOptions.LastResidentImport.Date >= Date.Today Then Exit Sub
+
+        Dim inputDirectory As New DirectoryInfo(Globals.GlobalSettings.UserOptions.ImportFolder)
+        If Not inputDirectory.Exists Then Exit Sub
+        Dim files() As FileInfo = inputDirectory.GetFiles("*" & DateTime.Now.ToString("dd-MMM-yyyy") & ".txt")
+        If files.Length = 0 Then files = inputDirectory.GetFiles("*" & DateTime.Now.ToString("d-MMM-yyyy") & ".txt")
+
+        For Each file As FileInfo In files
+            Try
+                Dim lcp As New QuanerenResidentImport
+                lcp.FileName = file.FullName
+                lcp.Import(TFFileIOBase.FileLockParameters.Lock)
+                Directory.CreateDirectory(Path.Combine(inputDirectory.FullName, "Archive"))
+                file.MoveTo(Path.Combine(inputDirectory.FullName, "Archive", file.Name))
+                Globals.GlobalSettings.UserOptions.LastResidentImport = DateTime.Now
+            Catch ex As Exception
+                If file.Exists Then
+                    Directory.CreateDirectory(Path.Combine(inputDirectory.FullName, "Failures"))
+                    file.MoveTo(Path.Combine(inputDirectory.FullName, "Failures", file.Name & DateTime.Now.ToString("MMddyyyyhhmmss")))
+                End If
+                EventLogEntry("LCP resident import failed for " & file.Name & ": " & ex.Message, EventLogType.Error)
+                SendQuanerenErrorEmail("LCP resident import failed for " & file.Name & ": " & ex.Message)
+            End Try
+        Next
     End Sub
 
     Private Sub SendQuanerenErrorEmail(Body As String)
@@ -314,7 +348,7 @@ Partial Public Class LockdownService
             Try
                 libLockdown.EMail.SendMailTF(Globals.GlobalSettings.UserOptions.QuanerenErrorEmail, "Interface Error", Body, False, "")
             Catch ex As Exception
-                EventLogEntry("Could not send error email: " & ex.Message, EventLogType.ServiceError)
+                EventLogEntry("Could not send error email: " & ex.Message, EventLogType.Error)
             End Try
         End If
     End Sub
@@ -335,7 +369,7 @@ Partial Public Class LockdownService
             Catch ex As Exception
                 ' The event log gets only the message; the station log gets the full exception
                 ' with its stack trace.
-                EventLogEntry("Error process TF Generic Billing Import: " & ex.Message, EventLogType.ServiceError)
+                EventLogEntry("Error process TF Generic Billing Import: " & ex.Message, EventLogType.Error)
                 Globals.GlobalSettings.Station.LogError("Error process TF Generic Billing Import: " & ex.ToString)
             Finally
                 ' The stream is closed even when parsing or the import fails.

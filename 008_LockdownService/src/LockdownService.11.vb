@@ -12,8 +12,8 @@ Partial Public Class LockdownService
         If libLockdown.Globals.GlobalSettings.UserOptions.TelerusInterfaceEnabled = True Then
             If DateTime.Now.AddSeconds(-5) >= libLockdown.Globals.GlobalSettings.UserOptions.LastTelerusExport Then
                 Try
-                    LogToLog4Net("Mod result of the minute (" & DateTime.Now.Minute.ToString & ") by 5 is: " & (DateTime.Now.Minute Mod 5).ToString, libLockdown.EventLogType.System, Log4NetLog)
-                    LogToLog4Net("Date.now.addseconds(-5) is: " & DateTime.Now.AddSeconds(-5).ToString("MM/dd/yyyy mm:hh:ss") & " and the date stored in Telerus is: " & libLockdown.Globals.GlobalSettings.UserOptions.LastTelerusExport.ToString("MM/dd/yyyy mm:hh:ss"), libLockdown.EventLogType.System, Log4NetLog)
+                    LogToLog4Net("Mod result of the minute (" & DateTime.Now.Minute.ToString & ") by 5 is: " & (DateTime.Now.Minute Mod 5).ToString, libLockdown.EventLogType.Information, Log4NetLog)
+                    LogToLog4Net("Date.now.addseconds(-5) is: " & DateTime.Now.AddSeconds(-5).ToString("MM/dd/yyyy mm:hh:ss") & " and the date stored in Telerus is: " & libLockdown.Globals.GlobalSettings.UserOptions.LastTelerusExport.ToString("MM/dd/yyyy mm:hh:ss"), libLockdown.EventLogType.Information, Log4NetLog)
                     ' An export also needs the minute to be a multiple of 5. With a frequency of
                     ' 5, an export at 10:05 sets the next time to 10:10, and that run happens on
                     ' the 10:10 tick.
@@ -26,7 +26,7 @@ Partial Public Class LockdownService
                         TelerusExport.Export()
                     End If
                 Catch ex As Exception
-                    EventLogEntry("Telerus Interface Error: " & ex.ToString & vbCrLf & ex.StackTrace, libLockdown.EventLogType.ErrorMessage)
+                    EventLogEntry("Telerus Interface Error: " & ex.ToString & vbCrLf & ex.StackTrace, libLockdown.EventLogType.Error)
                 End Try
             End If
         End If
@@ -42,7 +42,7 @@ Partial Public Class LockdownService
             libLockdown.KioskTransaction.ProcessKioskTransactions()
             libLockdown.KioskTransaction.ExportKioskTransactions()
         Catch ex As Exception
-            EventLogEntry("Failed to process kiosk transactions: " & ex.Message, libLockdown.EventLogType.ErrorMessage)
+            EventLogEntry("Failed to process kiosk transactions: " & ex.Message, libLockdown.EventLogType.Error)
         End Try
         If libLockdown.Globals.GlobalSettings.UserOptions.SELROLORInterfaceEnabled Then
             ' The SELROLOR file import is skipped entirely in SDDOCATM mode.
@@ -57,7 +57,7 @@ Partial Public Class LockdownService
                             Try
                                 Dim SELROLORKiosk As New libLockdown.SELROLORKioskTransactionIO
                                 SELROLORKiosk.FileName = f.FullName
-                                SELROLORKiosk.Import(libLockdown.TFFileIOBase.FileLockParameters.SharedRead)
+                                SELROLORKiosk.Import(libLockdown.TFFileIOBase.FileLockParameters.NoLock)
                                 'Need to check existence first AFTER CALLING IMPORT     
                                 If f.Exists Then
 
@@ -86,12 +86,12 @@ Partial Public Class LockdownService
                                     End If
                                 Catch eFileExceptions As Exception
                                 End Try
-                                EventLogEntry("Problem deleting file: " & f.FullName & vbCrLf & ex.Message, libLockdown.EventLogType.ErrorMessage)
+                                EventLogEntry("Problem deleting file: " & f.FullName & vbCrLf & ex.Message, libLockdown.EventLogType.Error)
                             End Try
                         Next
                     End If
                 Catch ex As Exception
-                    EventLogEntry("Problem importing Kiosk Transaction: " & vbCrLf & ex.Message, libLockdown.EventLogType.ErrorMessage)
+                    EventLogEntry("Problem importing Kiosk Transaction: " & vbCrLf & ex.Message, libLockdown.EventLogType.Error)
                 End Try
             End If
         End If
@@ -106,10 +106,10 @@ Partial Public Class LockdownService
             ' errors.
             Errors = DM.Start(False)
             If Errors.Length > 0 Then
-                EventLogEntry("Errors during daily maintenance: " & Errors, libLockdown.EventLogType.ErrorMessage)
+                EventLogEntry("Errors during daily maintenance: " & Errors, libLockdown.EventLogType.Error)
             End If
         Catch ex As Exception
-            EventLogEntry("Failed to process daily maintenance: " & ex.Message, libLockdown.EventLogType.ErrorMessage)
+            EventLogEntry("Failed to process daily maintenance: " & ex.Message, libLockdown.EventLogType.Error)
         End Try
     End Sub
 #End Region
@@ -127,37 +127,37 @@ Partial Public Class LockdownService
             Dim WebServiceTransferType As WebServices.FileTransferType
             ' A warehouse uploads and a site downloads.
             If (Globals.GlobalSettings.UserOptions.IsWarehouse) Then
-                WebServiceTransferType = (WebServices.FileTransferType.Upload)
+                WebServiceTransferType = (WebServices.FileTransferType.UploadToSite)
             Else
-                WebServiceTransferType = (WebServices.FileTransferType.Download)
+                WebServiceTransferType = (WebServices.FileTransferType.UploadFromSite)
             End If
-            FileTransfers.DBFind(True, libLockdown.FileTransferList.DBFindEnum.FindPendingTransfers, 0)
+            FileTransfers.DBFind(True, libLockdown.FileTransferList.DBFindEnum.Top100PendingTransferring, 0)
             If FileTransfers.Count > 0 Then
                 For Each ft As libLockdown.FileTransfer In FileTransfers
-                    ' A Pending transfer claimed by this station within the last 5 minutes is left
-                    ' alone. Waiting transfers are taken. Another station's Pending transfer can
-                    ' be taken after 5 minutes. Any Pending transfer, this station's included, is
-                    ' taken after 6.5 minutes. For a claim made at 10:00:00, another station's
+                    ' A Transferring transfer claimed by this station within the last 5 minutes is
+                    ' left alone. Pending transfers are taken. Another station's Transferring
+                    ' transfer can be taken after 5 minutes. Any Transferring transfer, this
+                    ' station's included, is taken after 6.5 minutes. For a claim made at 10:00:00, another station's
                     ' record is free from 10:05:00 and this station's own from 10:06:30.
-                    If ft.StationName.Trim = Globals.GlobalSettings.Station.Name.Trim And ft.Type = libLockdown.FileTransfer.FileTransferType.Pending And DateTime.Now.Subtract(New TimeSpan(0, 5, 0)) <= ft.TransferTime Then
+                    If ft.StationName.Trim = Globals.GlobalSettings.Station.Name.Trim And ft.Type = libLockdown.FileTransfer.FileTransferType.Transferring And DateTime.Now.Subtract(New TimeSpan(0, 5, 0)) <= ft.TransferTime Then
                         'This station is already processing this transfer.
                         'Skip. 
-                    ElseIf ft.Type = libLockdown.FileTransfer.FileTransferType.Waiting Then
+                    ElseIf ft.Type = libLockdown.FileTransfer.FileTransferType.Pending Then
                         NextTransfer = ft
-                    ElseIf ft.Type = libLockdown.FileTransfer.FileTransferType.Pending And ft.StationName.Trim <> Globals.GlobalSettings.Station.Name.Trim And DateTime.Now.Subtract(New TimeSpan(0, 5, 0)) > ft.TransferTime Then
+                    ElseIf ft.Type = libLockdown.FileTransfer.FileTransferType.Transferring And ft.StationName.Trim <> Globals.GlobalSettings.Station.Name.Trim And DateTime.Now.Subtract(New TimeSpan(0, 5, 0)) > ft.TransferTime Then
                         'Use this as  an uncompleted transfer. It's been over 5 minutes.
                         NextTransfer = ft
-                    ElseIf ft.Type = libLockdown.FileTransfer.FileTransferType.Pending And DateTime.Now.Subtract(New TimeSpan(0, 6, 30)) > ft.TransferTime Then
+                    ElseIf ft.Type = libLockdown.FileTransfer.FileTransferType.Transferring And DateTime.Now.Subtract(New TimeSpan(0, 6, 30)) > ft.TransferTime Then
                         'If a pending transfer is almost 7 minutes old it must be stuck so use it. 
                         'This should rarely happen but maybe when the transfer engine is misbehaving.
                         NextTransfer = ft
                     End If
 
                     If FileTransfer IsNot Nothing Then
-                        ' Marking the record Pending with this station, user and time and saving
+                        ' Marking the record Transferring with this station, user and time and saving
                         ' it with DBUpdate makes the claim visible to other stations before the
                         ' transfer starts.
-                        NextTransfer.Type = libLockdown.FileTransfer.FileTransferType.Pending
+                        NextTransfer.Type = libLockdown.FileTransfer.FileTransferType.Transferring
                         NextTransfer.TransferTime = DateTime.Now
                         NextTransfer.UserID = Globals.GlobalSettings.CurrentUser.UserID
                         NextTransfer.StationName = Globals.GlobalSettings.Station.Name
@@ -176,7 +176,7 @@ Partial Public Class LockdownService
                         If (Not CurrentFullPath.StartsWith("\\") AndAlso CurrentFullPath.StartsWith("\")) Then
                             CurrentFullPath = IO.Path.Combine(Globals.GlobalSettings.StationConfig.SharedFolder, CurrentFullPath.Substring(1))
                         End If
-                        LogToLog4Net("Trying to transfer file...", libLockdown.EventLogType.System, Log4NetLog)
+                        LogToLog4Net("Trying to transfer file...", libLockdown.EventLogType.Information, Log4NetLog)
 
 
                         ' The web-service branch passes the record's own WebPackEmailCode and
@@ -200,7 +200,7 @@ Partial Public Class LockdownService
         End Try
     End Sub
     Private Sub FileUpload_UploadComplete(ByVal Success As Boolean, ByVal Message As String, ByVal TransferID As Integer, ByVal UploadResult As WebServices.TransferReturn) Handles FileTransfer.UploadComplete
-        LogToLog4Net("Upload completed with Success(" & Success.ToString & "), TransferID(" & TransferID.ToString & ")", libLockdown.EventLogType.System, Log4NetLog)
+        LogToLog4Net("Upload completed with Success(" & Success.ToString & "), TransferID(" & TransferID.ToString & ")", libLockdown.EventLogType.Information, Log4NetLog)
         ' UploadSuccess and UploadFailed read these fields rather than parameters, so they must be
         ' assigned before either is called. The next UploadComplete event overwrites them.
         _UploadCompleteTransferID = TransferID
@@ -208,39 +208,39 @@ Partial Public Class LockdownService
         _UploadCompleteResult = UploadResult
         If Success Then
             libLockdown.Globals.GlobalSettings.SiteOptions.LastTransferDate = DateTime.Now
-            LogToLog4Net("Success", libLockdown.EventLogType.System, Log4NetLog)
+            LogToLog4Net("Success", libLockdown.EventLogType.Information, Log4NetLog)
             UploadSuccess()
         Else
-            LogToLog4Net("Failure", libLockdown.EventLogType.System, Log4NetLog)
+            LogToLog4Net("Failure", libLockdown.EventLogType.Information, Log4NetLog)
             UploadFailed()
         End If
     End Sub
     Private Sub UploadSuccess()
         Dim FileTransfers As New libLockdown.FileTransferList
         ' The record is reloaded by ID rather than reusing the list from TransferPendingFiles.
-        FileTransfers.DBFind(True, libLockdown.FileTransferList.DBFindEnum.FindByFilter, _UploadCompleteTransferID)
+        FileTransfers.DBFind(True, libLockdown.FileTransferList.DBFindEnum.ByID, _UploadCompleteTransferID)
         Try
             If FileTransfers.Count > 0 Then
-                FileTransfers(0).Type = libLockdown.FileTransfer.FileTransferType.Success
+                FileTransfers(0).Type = libLockdown.FileTransfer.FileTransferType.Complete
                 FileTransfers(0).Message = _UploadCompleteMessage
                 FileTransfers.DBUpdate()
             Else
-                EventLogEntry("File transfer not found. ", libLockdown.EventLogType.ErrorMessage)
+                EventLogEntry("File transfer not found. ", libLockdown.EventLogType.Error)
             End If
         Catch ex As Exception
-            EventLogEntry("File transfer error in UploadSuccess: " & ex.Message, libLockdown.EventLogType.ErrorMessage)
+            EventLogEntry("File transfer error in UploadSuccess: " & ex.Message, libLockdown.EventLogType.Error)
         End Try
     End Sub
     Private Sub UploadFailed()
         Dim FileTransfers As New libLockdown.FileTransferList
-        FileTransfers.DBFind(True, libLockdown.FileTransferList.DBFindEnum.FindByFilter, _UploadCompleteTransferID)
+        FileTransfers.DBFind(True, libLockdown.FileTransferList.DBFindEnum.ByID, _UploadCompleteTransferID)
         Try
             If FileTransfers.Count > 0 Then
                 With FileTransfers(0)
                     ' NoFile fails the record at once. Any other failure counts up Retries and
                     ' leaves Type as it was. With Retries at 0, the first three failures raise it
                     ' to 1, 2 and 3, and the fourth marks the record Failed.
-                    If _UploadCompleteResult = libLockdown.WebServices.TransferReturn.NoFile Then
+                    If _UploadCompleteResult = libLockdown.WebServices.TransferReturn.BadFileName Then
                         .Type = libLockdown.FileTransfer.FileTransferType.Failed
                         .Message = "File does not exist."
                     Else
@@ -255,7 +255,7 @@ Partial Public Class LockdownService
                 FileTransfers.DBUpdate()
             End If
         Catch ex As Exception
-            EventLogEntry("File transfer error in UploadFailure: " & ex.Message, libLockdown.EventLogType.ErrorMessage)
+            EventLogEntry("File transfer error in UploadFailure: " & ex.Message, libLockdown.EventLogType.Error)
         End Try
     End Sub
 #End Region
@@ -351,7 +351,7 @@ Partial Public Class LockdownService
             End If
         Catch ex As Exception
             ' The full exception text is logged and the method does not rethrow.
-            EventLogEntry(ex.ToString, EventLogType.ErrorMessage)
+            EventLogEntry(ex.ToString, EventLogType.Error)
         Finally
 
         End Try

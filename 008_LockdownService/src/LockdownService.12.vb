@@ -62,7 +62,7 @@ Partial Public Class LockdownService
             End Try
         End If
 
-        If GlobalSettings.UserOptions.CurrentChargeInterface = TFFileIOBase.ChargeInterfaces.ZalnoriaCounty Then
+        If GlobalSettings.UserOptions.CurrentChargeInterface = TFFileIOBase.ChargeInterfaces.Zalnoria Then
             Try
                 Dim importDirectory As New DirectoryInfo(GlobalSettings.UserOptions.ChargeImportFolder)
                 If importDirectory.Exists Then
@@ -209,7 +209,7 @@ Partial Public Class LockdownService
                             If fi.CreationTimeUtc.AddMinutes(1) <= DateTime.UtcNow Then
                                 Dim [interFace] As New InventoryAdjustmentInterface()
                                 [interFace].FileName = fi.FullName
-                                [interFace].Import(TFFileIOBase.FileLockParameters.ReadDispLockRetOnLockFailure)
+                                [interFace].Import(TFFileIOBase.FileLockParameters.Lock)
                                 ' The file is archived only if it still exists after the import.
                                 If fi.Exists Then
                                     If Not Directory.Exists(Path.Combine(importDirectory.FullName, "Archive")) Then
@@ -311,7 +311,7 @@ Partial Public Class LockdownService
                     Try
                         io = New JPayIO()
                         io.FileName = fi.FullName
-                        io.Import(TFFileIOBase.FileLockParameters.ReadDispLockRetOnLockFailure)
+                        io.Import(TFFileIOBase.FileLockParameters.Lock)
                         If fi.Exists Then
                             If Not Directory.Exists(Path.Combine(importFolder.FullName, "Archive")) Then
                                 Directory.CreateDirectory(Path.Combine(importFolder.FullName, "Archive"))
@@ -353,7 +353,7 @@ Partial Public Class LockdownService
                     Try
                         io = New JPayV2IO()
                         io.FileName = fi.FullName
-                        io.Import(TFFileIOBase.FileLockParameters.ReadDispLockRetOnLockFailure)
+                        io.Import(TFFileIOBase.FileLockParameters.Lock)
                         If fi.Exists Then
                             If Not Directory.Exists(Path.Combine(importFolder.FullName, "Archive")) Then
                                 Directory.CreateDirectory(Path.Combine(importFolder.FullName, "Archive"))
@@ -416,7 +416,7 @@ Partial Public Class LockdownService
                     Try
                         io = New GTLIO()
                         io.FileName = fi.FullName
-                        io.Import(TFFileIOBase.FileLockParameters.ReadDispLockRetOnLockFailure)
+                        io.Import(TFFileIOBase.FileLockParameters.Lock)
                         If fi.Exists Then
                             If Not Directory.Exists(Path.Combine(importFolder.FullName, "Archive")) Then
                                 Directory.CreateDirectory(Path.Combine(importFolder.FullName, "Archive"))

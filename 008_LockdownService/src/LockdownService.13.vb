@@ -19,7 +19,7 @@ Partial Public Class LockdownService
 
         'fist get the restriction object
         Dim restrictionList As New libLockdown.RestrictionList
-        restrictionList.DBFind(libLockdown.RestrictionList.DBFindEnum.ID, Globals.GlobalSettings.UserOptions.CallingRestrictionID(""))
+        restrictionList.DBFind(libLockdown.RestrictionList.DBFindEnum.ByID, Globals.GlobalSettings.UserOptions.CallingRestrictionID(""))
         Dim restriction As libLockdown.Restriction
         If Not restrictionList Is Nothing AndAlso restrictionList.Count > 0 Then
             restriction = restrictionList.Item(0)
@@ -33,7 +33,7 @@ Partial Public Class LockdownService
         ' Rules are loaded only for auto-assign restrictions, and assignments only for manual
         ' ones.
         If restriction.IsAutoAssign Then
-            restRuleList.DBFind(True, libLockdown.RestrictionRuleList.DBFindEnum.RestrictionID, restriction.RestrictionID)
+            restRuleList.DBFind(True, libLockdown.RestrictionRuleList.DBFindEnum.ByRestrictionID, restriction.RestrictionID)
         End If
         If restriction.IsManualAssign Then
             restAssignList.DBFind(libLockdown.RestrictionAssignmentList.DBFindEnum.RestrictionID, restriction.RestrictionID)
@@ -51,7 +51,7 @@ Partial Public Class LockdownService
             restAssignListLogicDeleted.DBFind(True, libLockdown.RestrictionAssignmentList.DBFindEnum.RestrictionID, restriction.RestrictionID, Nothing,
                                               libLockdown.modMisc.DateNow().AddDays(-1), libLockdown.modMisc.DateNow(), libLockdown.RestrictionAssignmentList.DBFindDatesEnum.EndDate)
 
-            entityList.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityType, libLockdown.FinancialEntity.EntityGroupEnum.Resident)
+            entityList.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityGroup, libLockdown.FinancialEntity.EntityGroupEnum.Resident)
 
             For Each entity As libLockdown.FinancialEntity In entityList
                 Dim isRestricted As Boolean = False
@@ -158,7 +158,7 @@ Partial Public Class LockdownService
 
             Dim tranDupeProtectionList As New libLockdown.TransactionDupeProtectionList
             ' Only records processed more than 5 minutes ago are cleared.
-            tranDupeProtectionList.DBFind(True, libLockdown.TransactionDupeProtectionList.DbFindEnum.ProcessDateOlderthan, libLockdown.modMisc.DateNow.AddMinutes(-5))
+            tranDupeProtectionList.DBFind(True, libLockdown.TransactionDupeProtectionList.DbFindEnum.OpenTransOlderThan, libLockdown.modMisc.DateNow.AddMinutes(-5))
 
             For Each tranDupe As libLockdown.TransactionDupeProtection In tranDupeProtectionList
 
@@ -258,7 +258,7 @@ Partial Public Class LockdownService
             Globals.GlobalSettings.UserOptions.LastFullBackup("") < libLockdown.modMisc.DateNow.AddHours(-CInt(Globals.GlobalSettings.UserOptions.LogBackupFrequency(""))) Then
                 'Log File Backup
 
-                Globals.GlobalSettings.Site.BackupDatabaseByType(libLockdown.LockdownTransfer.ILockdownTransferBackupType.Log)
+                Globals.GlobalSettings.Site.BackupDatabaseByType(libLockdown.LockdownTransfer.ILockdownTransferBackupType.Transaction)
                 Globals.GlobalSettings.UserOptions.LastLogBackup("") = libLockdown.modMisc.DateNow()
 
 
@@ -280,7 +280,7 @@ Partial Public Class LockdownService
 
         Try
             Dim backupList As New libLockdown.AutoOffsiteBackupList
-            backupList.DBFind(True, libLockdown.AutoOffsiteBackupList.DBFindEnum.BackupStatus, libLockdown.AutoOffsiteBackup.BackupStatuses.NeedsCompressed)
+            backupList.DBFind(True, libLockdown.AutoOffsiteBackupList.DBFindEnum.ByBackupStatus, libLockdown.AutoOffsiteBackup.BackupStatuses.ReadyToCompress)
             For Each backup As libLockdown.AutoOffsiteBackup In backupList
                 lastID = backup.AutoOffsiteBackupID
                 backup.CompressToZip()
@@ -288,7 +288,7 @@ Partial Public Class LockdownService
 
             ' A second pass also processes backups whose status is Compressing. lastID names the
             ' backup that failed, and the first failure stops the rest for this call.
-            backupList.DBFind(True, libLockdown.AutoOffsiteBackupList.DBFindEnum.BackupStatus, libLockdown.AutoOffsiteBackup.BackupStatuses.Compressing)
+            backupList.DBFind(True, libLockdown.AutoOffsiteBackupList.DBFindEnum.ByBackupStatus, libLockdown.AutoOffsiteBackup.BackupStatuses.Compressing)
             For Each backup As libLockdown.AutoOffsiteBackup In backupList
                 lastID = backup.AutoOffsiteBackupID
                 backup.CompressToZip()
@@ -303,7 +303,7 @@ Partial Public Class LockdownService
 
         Try
             Dim backupList As New libLockdown.AutoOffsiteBackupList
-            backupList.DBFind(True, libLockdown.AutoOffsiteBackupList.DBFindEnum.BackupStatus, libLockdown.AutoOffsiteBackup.BackupStatuses.NeedsFTP)
+            backupList.DBFind(True, libLockdown.AutoOffsiteBackupList.DBFindEnum.ByBackupStatus, libLockdown.AutoOffsiteBackup.BackupStatuses.ReadyToUpload)
             For Each backup As libLockdown.AutoOffsiteBackup In backupList
                 lastID = backup.AutoOffsiteBackupID
 
@@ -313,7 +313,7 @@ Partial Public Class LockdownService
 
             ' Same pattern as compression: FTPing backups get another upload attempt, and the
             ' first failure ends this call.
-            backupList.DBFind(True, libLockdown.AutoOffsiteBackupList.DBFindEnum.BackupStatus, libLockdown.AutoOffsiteBackup.BackupStatuses.FTPing)
+            backupList.DBFind(True, libLockdown.AutoOffsiteBackupList.DBFindEnum.ByBackupStatus, libLockdown.AutoOffsiteBackup.BackupStatuses.Uploading)
             For Each backup As libLockdown.AutoOffsiteBackup In backupList
                 lastID = backup.AutoOffsiteBackupID
 

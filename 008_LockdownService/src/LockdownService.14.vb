@@ -36,10 +36,10 @@ Partial Public Class LockdownService
             Dim topOffIssues As String = String.Empty
 
             If WRProperties.Count > 0 Then
-                Dim residents = WRProperties.BuildIDList(ResidentPropertyList.IDListTypeEnum.EntityIDList)
+                Dim residents = WRProperties.BuildIDList(ResidentPropertyList.IDListTypeEnum.EntityID)
 
                 Dim wrFundsList As New FinancialEntityList
-                wrFundsList.DBFind(True, FinancialEntityList.DBFindEnum.GetFinancialEntitiesForGroupList, residents)
+                wrFundsList.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, residents)
                 Dim wrFund As FinancialEntity = Nothing
 
                 For Each p In WRProperties
@@ -134,7 +134,7 @@ Partial Public Class LockdownService
 
             'Refresh the CashDrawer balance status statuses...
             Dim cashdrawers As New CashDrawerList()
-            cashdrawers.DBFind(CashDrawerList.DBFindEnum.AllCashdrawers, 0)
+            cashdrawers.DBFind(CashDrawerList.DBFindEnum.All, 0)
 
             For Each cashdrawer As CashDrawer In cashdrawers
                 Dim cdBalance As Long = GlobalSettings.CashDrawerAmountByCashdrawer(cashdrawer, True)
@@ -154,7 +154,7 @@ Partial Public Class LockdownService
             'Refresh the system statuses
 
             If GlobalSettings.UserOptions.HandheldEnable("") Then
-                Dim tCount As Integer = HandheldTransactionList.DBCount(HandheldTransactionList.DBCountEnum.CountUnpostedTransactions, Nothing)
+                Dim tCount As Integer = HandheldTransactionList.DBCount(HandheldTransactionList.DBCountEnum.AllUnposted, Nothing)
                 If tCount > 0 Then
                     GlobalSettings.UserOptions.HandheldUnpostedCountStatus("") = True
                 Else
@@ -208,10 +208,7 @@ Partial Public Class LockdownService
         End Try
     End Sub
 
-    Private Sub StartProxyHost()
-        Dim isHttps As Boolean = LockdownProxyServicePath.IndexOf("https://") > -1
-        Dim serviceHostName As String = GlobalSettings.Configuration.HostName
-        Dim servicePort As Integer = GlobalSettings.Configuration.ProxyServicePort
+    Private Sub StartProxyHost(serviceHostName As String, servicePort As Integer, isHttps As Boolean)
         Task.Factory.StartNew(Sub()
 
                                   Try
@@ -241,6 +238,48 @@ Partial Public Class LockdownService
                               End Sub, _proxyHostCancellationToken.Token)
     End Sub
 
+    ''' <summary>
+    ''' Answers a station's LDSRVPROBE broadcast with this server's shared-folder and SQL settings.
+    ''' </summary>
+    Private Sub HandleIncomingLdsrvProbePackets(packetHeader As NetworkCommsDotNet.PacketHeader, connection As NetworkCommsDotNet.Connections.Connection, incomingString As String)
+        Dim sc As New libLockdown.StationConfig()
+        EventLogEntry("Received Message  ", EventLogType.Information)
+        Try
+            Dim parts() As String = incomingString.Split({"|"c})
+
+            NetworkCommsDotNet.Connections.UDP.UDPConnection.SendObject(Of String)("LDSRVRESP",
+             (parts(0) & "|" & ' Arg - 0
+             sc.ServerSharedFolder & "|" & ' Arg - 1
+             sc.SharedFolderLocal & "|" & ' Arg - 2
+             sc.ServerName & "|" & ' Arg - 3
+             sc.EncryptedSQLPassword & "|" & ' Arg - 4
+             sc.SQLInstanceName & "|" & ' Arg - 5
+             sc.SharedFolder & "|" & ' Arg - 6
+             sc.AllowSharedFolders), ' Arg - 7
+             New Net.IPEndPoint(Net.IPAddress.Broadcast, 24544))
+
+            EventLogEntry(
+                "Incoming Message from " & connection.ToString & " saying " & parts(1) & " " &
+                connection.ConnectionInfo.LocalEndPoint.ToString & " " &
+                connection.ConnectionInfo.RemoteEndPoint.ToString, EventLogType.Information)
+            Debug.WriteLine("Incoming Message from " & connection.ToString & " saying " & parts(1) & " " &
+                    connection.ConnectionInfo.LocalEndPoint.ToString & " " &
+                    connection.ConnectionInfo.RemoteEndPoint.ToString)
+        Catch ex As Exception
+            EventLogEntry(ex.ToString, EventLogType.[Error])
+        End Try
+    End Sub
+
+    Private calledonce As Boolean
+
+    ''' <summary>
+    ''' Remote OLA-AC request (packet LDSRVROLAAC, "|unlock all|from web host|user ID"). Nothing in
+    ''' the code base tells what the override changes, so the request is only logged.
+    ''' </summary>
+    Private Sub LDOnlyOverrideAfterClosedCheck(UnlockAll As Boolean, UserID As Integer, FromWebHost As Boolean)
+        EventLogEntry("Remote OLA-AC request for user " & UserID & " (unlock all: " & UnlockAll & ", from web host: " & FromWebHost & ") was not carried out.", EventLogType.Warning)
+    End Sub
+
     Private Sub GetServerList()
         If Not calledonce Then
             calledonce = True
@@ -249,46 +288,18 @@ Partial Public Class LockdownService
 
         EventLogEntry("Looking up servers.....", EventLogType.Information)
         Try
-            Dim sc As New libLockdown.StationConfig()
-
-            NetworkCommsDotNet.NetworkComms.AppendGlobalIncomingPacketHandler(Of String)("LDSRVRESP", Sub(packetHeader, connection, incomingString)
-                                                                                                          EventLogEntry("Received Message  ", EventLogType.ApplicationData)
-                                                                                                          Try
-                                                                                                              Dim parts() As String = incomingString.Split({"|"c})
-
-                                                                                                              NetworkCommsDotNet.Connections.UDP.UDPConnection.SendObject(Of String)("LDSRVRESP",
-                                                                                                               (parts(0) & "|" & ' Arg - 0
-                                                                                                               sc.ServerSharedFolder & "|" & ' Arg - 1
-                                                                                                               sc.SharedFolderLocal & "|" & ' Arg - 2
-                                                                                                               sc.ServerName & "|" & ' Arg - 3
-                                                                                                               sc.EncryptedSQLPassword & "|" & ' Arg - 4
-                                                                                                               sc.SQLInstanceName & "|" & ' Arg - 5
-                                                                                                               sc.SharedFolder & "|" & ' Arg - 6
-                                                                                                               sc.AllowSharedFolders), ' Arg - 7
-                                                                                                               New Net.IPEndPoint(Net.IPAddress.Broadcast, 24544))
-
-                                                                                                              EventLogEntry(
-                                                                                                                  "Incoming Message from " & connection.ToString & " saying " & parts(1) & " " &
-                                                                                                                  connection.ConnectionInfo.LocalEndPoint.ToString & " " &
-                                                                                                                  connection.ConnectionInfo.RemoteEndPoint.ToString, EventLogType.ApplicationData)
-                                                                                                              Debug.WriteLine("Incoming Message from " & connection.ToString & " saying " & parts(1) & " " &
-                                                                                                                      connection.ConnectionInfo.LocalEndPoint.ToString & " " &
-                                                                                                                      connection.ConnectionInfo.RemoteEndPoint.ToString)
-                                                                                                          Catch ex As Exception
-                                                                                                              EventLogEntry(ex.ToString, EventLogType.[Error])
-                                                                                                          End Try
-                                                                                                      End Sub)
+            NetworkCommsDotNet.NetworkComms.AppendGlobalIncomingPacketHandler(Of String)("LDSRVRESP", AddressOf HandleIncomingLdsrvProbePackets)
             NetworkCommsDotNet.NetworkComms.AppendGlobalIncomingPacketHandler(Of String)("LDSRVSTTSTOP", Sub(packetHeader, connection, incomingString)
-                                                                                                             EventLogEntry("Receiving STOP Request", EventLogType.ApplicationData)
+                                                                                                             EventLogEntry("Receiving STOP Request", EventLogType.Information)
                                                                                                              Try
-                                                                                                                 StopService()
+                                                                                                                 Me.Stop()
                                                                                                              Catch ex As Exception
                                                                                                                  EventLogEntry(ex.ToString, EventLogType.[Error])
                                                                                                              End Try
-                                                                                                             EventLogEntry("STOP Request Finished", EventLogType.ApplicationData)
+                                                                                                             EventLogEntry("STOP Request Finished", EventLogType.Information)
                                                                                                          End Sub)
             NetworkCommsDotNet.NetworkComms.AppendGlobalIncomingPacketHandler(Of String)("LDSRVROLAAC", Sub(packetHeader, connection, incomingString)
-                                                                                                            EventLogEntry("Receiving Remote OLA-AC Request", EventLogType.ApplicationData)
+                                                                                                            EventLogEntry("Receiving Remote OLA-AC Request", EventLogType.Information)
                                                                                                             Try
                                                                                                                 Dim parts() As String = incomingString.Split({"|"c})
                                                                                                                 Dim tUserId As Integer = CInt(parts(3))
@@ -298,7 +309,7 @@ Partial Public Class LockdownService
                                                                                                             Catch ex As Exception
                                                                                                                 EventLogEntry(ex.ToString(), EventLogType.[Error])
                                                                                                             End Try
-                                                                                                            EventLogEntry("Remote OLA-AC Request Finished", EventLogType.ApplicationData)
+                                                                                                            EventLogEntry("Remote OLA-AC Request Finished", EventLogType.Information)
                                                                                                         End Sub)
 
             EventLogEntry("Server ")

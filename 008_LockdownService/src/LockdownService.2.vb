@@ -123,7 +123,7 @@ Partial Public Class LockdownService
                                 End Try
                             End If
 
-                            If Globals.GlobalSettings.UserOptions.CurrentLANDAVELInterface = TFFileIOBase.Interfaces.ILEADSJMSInterface Then
+                            If Globals.GlobalSettings.UserOptions.CurrentLANDAVELInterface = TFFileIOBase.Interfaces.ILEADS Then
                                 'Look for any interface files to process here...
                                 Try
                                     ' ILEADS inmate files are deleted after a successful import,
@@ -139,7 +139,7 @@ Partial Public Class LockdownService
                                             'Iterate through the landavel folder files...
                                             Try
                                                 Dim fio As New ILEADSJMSInterface With {.FileName = fiFile.FullName}
-                                                fio.Import(TFFileIOBase.FileLockParameters.LockFile, Nothing, True, False)
+                                                fio.Import(TFFileIOBase.FileLockParameters.Lock, Nothing, True, False)
                                                 'If successful -- then archive the file
                                                 If fiFile.Exists = True Then fiFile.Delete()
                                             Catch ex As Exception
@@ -238,7 +238,7 @@ Partial Public Class LockdownService
                                             'Iterate through the landavel folder files...
                                             Try
                                                 Dim fio As New ILEADSBondingInterface With {.FileName = fiFile.FullName}
-                                                fio.Import(TFFileIOBase.FileLockParameters.LockFile, Nothing, True, False)
+                                                fio.Import(TFFileIOBase.FileLockParameters.Lock, Nothing, True, False)
                                                 'If successful -- then archive the file
                                                 If fiFile.Exists = True Then
                                                     'Need to get this to become not ready if we find a problem with a file.
@@ -287,7 +287,7 @@ Partial Public Class LockdownService
                                             Try
                                                 Dim fio As New clCashBoundBondingIO
                                                 fio.FileName = fiFile.FullName
-                                                fio.Import(TFFileIOBase.FileLockParameters.LockFile, Nothing, True, False)
+                                                fio.Import(TFFileIOBase.FileLockParameters.Lock, Nothing, True, False)
                                                 'If successful -- then archive the file
 
                                                 If fiFile.Exists = True Then 'And no errors from the import section
@@ -335,7 +335,7 @@ Partial Public Class LockdownService
                                                 Try
                                                     Dim fio As New JailTrackerBondingIO
                                                     fio.FileName = fiFile.FullName
-                                                    fio.Import(TFFileIOBase.FileLockParameters.LockFile, Nothing, True, False)
+                                                    fio.Import(TFFileIOBase.FileLockParameters.Lock, Nothing, True, False)
                                                     'If successful -- then archive the file
 
                                                     If fiFile.Exists = True Then 'And no errors from the import section
@@ -392,7 +392,7 @@ Partial Public Class LockdownService
                                                 Try
                                                     fio = New NewWorldResidentIOMSD
                                                     fio.FileName = fiFile.FullName
-                                                    fio.Import(TFFileIOBase.FileLockParameters.LockFile)
+                                                    fio.Import(TFFileIOBase.FileLockParameters.Lock)
                                                     'If successful -- then archive the file
                                                     If fiFile.Exists = True Then
                                                         Dim aid As New IO.DirectoryInfo(System.IO.Path.Combine(Globals.GlobalSettings.UserOptions.ImportFolder, "Archive"))
@@ -444,7 +444,7 @@ Partial Public Class LockdownService
                                                 Try
                                                     fio = New NewWorldTelrozaMD
                                                     fio.FileName = fiFile.FullName
-                                                    fio.Import(TFFileIOBase.FileLockParameters.LockFile)
+                                                    fio.Import(TFFileIOBase.FileLockParameters.Lock)
                                                     'If successful -- then archive the file
                                                     If fiFile.Exists = True Then
                                                         Dim aid As New IO.DirectoryInfo(System.IO.Path.Combine(Globals.GlobalSettings.UserOptions.ImportFolder, "Archive"))
@@ -489,7 +489,7 @@ Partial Public Class LockdownService
                                                 Try
                                                     fio = New NewWorldMSDBondingIO
                                                     fio.FileName = fiFile.FullName
-                                                    fio.Import(TFFileIOBase.FileLockParameters.LockFile)
+                                                    fio.Import(TFFileIOBase.FileLockParameters.Lock)
                                                     'If successful -- then archive the file
                                                     If fiFile.Exists = True Then
                                                         Dim aid As New IO.DirectoryInfo(System.IO.Path.Combine(Globals.GlobalSettings.UserOptions.NewWorldMSDBondingImportFolder, "Archive"))
@@ -531,7 +531,7 @@ Partial Public Class LockdownService
                                             Try
                                                 Dim fio As New CISJMSInterface
                                                 fio.FileName = fiFile.FullName
-                                                fio.Import(TFFileIOBase.FileLockParameters.LockFile, Nothing, False)
+                                                fio.Import(TFFileIOBase.FileLockParameters.Lock, Nothing, False)
                                                 'If successful -- then archive the file
                                                 If fiFile.Exists = True Then fiFile.Delete()
                                             Catch ex As Exception
@@ -563,7 +563,7 @@ Partial Public Class LockdownService
                                             Try
                                                 Dim fio As New ParagonIO
                                                 fio.FileName = fiFile.FullName
-                                                fio.Import(TFFileIOBase.FileLockParameters.LockFile, Nothing, False)
+                                                fio.Import(TFFileIOBase.FileLockParameters.Lock, Nothing, False)
                                                 ' FlushArchive runs here once for each imported
                                                 ' file, after that file's import, with 30 instead of
                                                 ' the 7 used by the NewWorld blocks. It does not run
@@ -608,7 +608,7 @@ Partial Public Class LockdownService
                                                 fio.FileName = fiFile.FullName
                                                 ' Paragon 2 deletes a file after a successful import
                                                 ' instead of archiving it.
-                                                fio.Import(TFFileIOBase.FileLockParameters.LockFile, Nothing, False)
+                                                fio.Import(TFFileIOBase.FileLockParameters.Lock, Nothing, False)
 
                                                 If fiFile.Exists = True Then
                                                     fiFile.Delete()
@@ -677,7 +677,7 @@ Partial Public Class LockdownService
                                             Try
                                                 Dim fio As New ZalnoriaBondingInterface
                                                 fio.FileName = fiFile.FullName
-                                                fio.Import(TFFileIOBase.FileLockParameters.LockFile, Nothing, False, False)
+                                                fio.Import(TFFileIOBase.FileLockParameters.Lock, Nothing, False, False)
                                                 'If successful -- then archive the file
                                                 If Globals.GlobalSettings.UserOptions.CurrentChargeInterface = TFFileIOBase.ChargeInterfaces.Zalnoria Then
                                                     If Directory.Exists(Globals.GlobalSettings.UserOptions.ChargeImportFolder) = False Then
@@ -723,7 +723,7 @@ Partial Public Class LockdownService
                                             Try
                                                 Dim fio As New FenmenixBondingInterface
                                                 fio.FileName = fiFile.FullName
-                                                fio.Import(TFFileIOBase.FileLockParameters.LockFile, Nothing, False, False)
+                                                fio.Import(TFFileIOBase.FileLockParameters.Lock, Nothing, False, False)
                                                 'If successful -- then archive the file
                                                 If Directory.Exists(Path.Combine(di.FullName, "Archive")) = False Then
                                                     Directory.CreateDirectory(Path.Combine(di.FullName, "Archive"))

@@ -67,7 +67,7 @@ Partial Public Class LockdownService
             End If
 
         Catch ex As Exception
-            EventLogEntry(ex.Message & " " & ex.StackTrace, EventLogType.ErrorEvent)
+            EventLogEntry(ex.Message & " " & ex.StackTrace, EventLogType.Error)
         Finally
             ' This restarts the ten-second timer whatever happened in this tick, including after
             ' an exception.
@@ -141,7 +141,7 @@ Partial Public Class LockdownService
 
 
         Catch ex As Exception
-            EventLogEntry(ex.Message & " " & ex.StackTrace, EventLogType.ErrorEvent)
+            EventLogEntry(ex.Message & " " & ex.StackTrace, EventLogType.Error)
         Finally
             ' The timer is restarted ahead of the cleanup, whether or not the tick failed.
             If OffsiteBackupTimer.Enabled = False Then OffsiteBackupTimer.Start()
@@ -151,7 +151,7 @@ Partial Public Class LockdownService
                 GlobalSettings.CleanUp()
             Catch internalEx As Exception
                 Try
-                    EventLogEntry("There was a problem cleaning up global settings for OffsiteBackupTimer " & vbCrLf & internalEx.Message, EventLogType.ErrorEvent)
+                    EventLogEntry("There was a problem cleaning up global settings for OffsiteBackupTimer " & vbCrLf & internalEx.Message, EventLogType.Error)
                 Catch internalinternalEx As Exception
                     'Do nothing.
                 End Try
@@ -238,7 +238,7 @@ Partial Public Class LockdownService
                                                 ksdocgrosssalesexport.ExportBatchFile()
                                                 .IXVELIOGrossSalesLastExport = Date.Now
                                             Catch exksdocgrosssales As Exception
-                                                EventLogEntry("IXVELIO Gross Sales Export Interface Error: " & exksdocgrosssales.Message, EventLogType.ErrorEvent)
+                                                EventLogEntry("IXVELIO Gross Sales Export Interface Error: " & exksdocgrosssales.Message, EventLogType.Error)
                                             End Try
                                             ' This is reached even if the gross sales export
                                             ' failed, since that error is caught inside. The order
@@ -247,7 +247,7 @@ Partial Public Class LockdownService
                                             .IXVELIOOrderDetailsLastExport = Date.Now
 
                                         Catch exksdocOrder As Exception
-                                            EventLogEntry("IXVELIO Order Export Interface Error: " & exksdocOrder.Message, EventLogType.ErrorEvent)
+                                            EventLogEntry("IXVELIO Order Export Interface Error: " & exksdocOrder.Message, EventLogType.Error)
                                         End Try
                                     End If
                                 End If
@@ -278,12 +278,12 @@ Partial Public Class LockdownService
                                                 ksdocjuvgrosssalesexport.ExportBatchFile()
                                                 .KSDOCJUVGrossSalesLastExport = Date.Now
                                             Catch exksdocjuvgrosssales As Exception
-                                                EventLogEntry("IXVELIO JUV Gross Sales Export Interface Error: " & exksdocjuvgrosssales.Message, EventLogType.ErrorEvent)
+                                                EventLogEntry("IXVELIO JUV Gross Sales Export Interface Error: " & exksdocjuvgrosssales.Message, EventLogType.Error)
                                             End Try
                                             .KSDOCJUVOrderDetailsLastExport = Date.Now
 
                                         Catch exksdocjuvOrder As Exception
-                                            EventLogEntry("IXVELIO JUV Order Export Interface Error: " & exksdocjuvOrder.Message, EventLogType.ErrorEvent)
+                                            EventLogEntry("IXVELIO JUV Order Export Interface Error: " & exksdocjuvOrder.Message, EventLogType.Error)
                                         End Try
                                     End If
                                 End If
@@ -304,7 +304,7 @@ Partial Public Class LockdownService
                                             ksdoccreditexport.RunDate = Date.Now
                                             ksdoccreditexport.ExportBatchFile()
                                         Catch ksdoccexEx As Exception
-                                            EventLogEntry("IXVELIO Credit Export Interface Error: " & ksdoccexEx.Message, EventLogType.ErrorEvent)
+                                            EventLogEntry("IXVELIO Credit Export Interface Error: " & ksdoccexEx.Message, EventLogType.Error)
                                         End Try
 
                                         ' This is stamped even when the export threw, so a failed
@@ -330,7 +330,7 @@ Partial Public Class LockdownService
                                             ksdocjuvcreditexport.RunDate = Date.Now
                                             ksdocjuvcreditexport.ExportBatchFile()
                                         Catch ksdocjuvcexEx As Exception
-                                            EventLogEntry("IXVELIO JUV Credit Export Interface Error: " & ksdocjuvcexEx.Message, EventLogType.ErrorEvent)
+                                            EventLogEntry("IXVELIO JUV Credit Export Interface Error: " & ksdocjuvcexEx.Message, EventLogType.Error)
                                         End Try
 
                                         ' This is stamped even when the export threw, as with the
@@ -452,14 +452,14 @@ Partial Public Class LockdownService
 
 
         Catch ex As Exception
-            EventLogEntry(ex.Message & " " & ex.StackTrace, EventLogType.ErrorEvent)
+            EventLogEntry(ex.Message & " " & ex.StackTrace, EventLogType.Error)
         Finally
             If IXVELIOExportTimer.Enabled = False Then IXVELIOExportTimer.Start()
             Try
                 GlobalSettings.CleanUp()
             Catch internalEx As Exception
                 Try
-                    EventLogEntry("There was a problem cleaning up global settings for IXVELIOExportTimer " & vbCrLf & internalEx.Message, EventLogType.ErrorEvent)
+                    EventLogEntry("There was a problem cleaning up global settings for IXVELIOExportTimer " & vbCrLf & internalEx.Message, EventLogType.Error)
                 Catch internalinternalEx As Exception
                     'Do nothing.
                 End Try
@@ -467,7 +467,7 @@ Partial Public Class LockdownService
         End Try
     End Sub
 
-    Public Sub EventLogEntry(ByVal Message As String, ByVal Type As EventLogType)
+    Public Sub EventLogEntry(ByVal Message As String, Optional ByVal Type As EventLogType = EventLogType.Information)
         EventLogEntry(Message, Type, Nothing)
     End Sub
 

@@ -37,11 +37,11 @@ Partial Public Class LockdownService
                     Log4NetLog.Info(Message)
                 ' Security failures are logged at Error level and security successes at Info
                 ' level.
-                Case EventLogType.SecurityFailure
+                Case EventLogType.FailureAudit
                     Log4NetLog.Error(Message)
-                Case EventLogType.SecuritySuccess
+                Case EventLogType.SuccessAudit
                     Log4NetLog.Info(Message)
-                Case EventLogType.DebugInfo
+                Case EventLogType.Debug
                     Log4NetLog.Debug(Message)
             End Select
         End If
@@ -114,7 +114,7 @@ Partial Public Class LockdownService
         SyncLock _CreditReasonUpdates.SyncRoot
             If _CreditReasonUpdates.Contains(GlobalSettings.CurrentFacility.LoftsCustomerCode) Then
                 GlobalSettings.Log.WriteEntry("Credit Reason Update True")
-                LogToLog4Net("Credit Reason Update True", EventLogType.DebugInfo, New LogWrapper(Me.GetType))
+                LogToLog4Net("Credit Reason Update True", EventLogType.Debug, New LogWrapper(Me.GetType))
                 CreditReasonsImport()
             Else
                 Debug.WriteLine("No pending credit reason update entry for """ & GlobalSettings.CurrentFacility.LoftsCustomerCode & """")
@@ -166,13 +166,13 @@ Partial Public Class LockdownService
 
                 Dim txfs = From f In Directory.GetFiles(GlobalSettings.UserOptions.PhotoFolder) Select New IO.FileInfo(f)
                 Dim FEL As New FinancialEntityList
-                FEL.DBFind(True, FinancialEntityList.DBFindEnum.ByEntityGroup, FinancialEntity.EntityGroupEnum.Resident)
+                FEL.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident)
                 For Each txf In txfs
                     ' The whole file name, extension included, must equal a resident account
                     ' number. Other files are skipped.
                     If FEL.Find(FinancialEntityList.FindEnum.byAccountNumber, (txf.Name)) IsNot Nothing Then
                         Using bin = txf.OpenRead()
-                            SharedDocument.Update(bin, txf.Name, SharedDocument.FileTypes.Photo, txf.LastWriteTimeUtc)
+                            SharedDocument.Update(bin, txf.Name, SharedDocument.FileTypes.PhotoFolder, txf.LastWriteTimeUtc)
                         End Using
                     End If
                 Next
@@ -207,13 +207,13 @@ Partial Public Class LockdownService
                             ' Each deposit gets its own transaction, so one failing deposit is
                             ' rolled back and logged while the loop goes on with the rest.
                             GlobalSettings.Database.JoinTransaction()
-                            EL.DBFind(True, FinancialEntityList.DBFindEnum.byReferenceNumber, deposit.ResidentGuid.ToString)
+                            EL.DBFind(True, FinancialEntityList.DBFindEnum.ByGUID, deposit.ResidentGuid.ToString)
                             If EL.Count > 0 Then
                                 Dim Resident As FinancialEntity = EL(0)
                                 ' The Western Union TransactionID in "N" format is stored as the
                                 ' check number. Finding it means the credit was already booked, so
                                 ' the deposit is only confirmed again and never credited twice.
-                                TL.DBFind(True, TransactionList.DBFindEnum.byCheckNumber, deposit.TransactionID.ToString("N"))
+                                TL.DBFind(True, TransactionList.DBFindEnum.CheckByNumber, deposit.TransactionID.ToString("N"))
                                 If TL.Count = 0 Then
                                     If depositFee > 0 Then
                                         ' The fee is capped at the deposit. For example, amount
@@ -226,7 +226,7 @@ Partial Public Class LockdownService
                                     If depositFee > 0 Then
                                         ' TL is reused here to load the credit just created, so
                                         ' the fee can be billed against that transaction.
-                                        TL.DBFind(True, TransactionList.DBFindEnum.ByTransactionID, creditTX)
+                                        TL.DBFind(True, TransactionList.DBFindEnum.TransactionByID, creditTX)
                                         If TL.Count > 0 Then
                                             Dim WUCreditTransaction As Transaction = TL(0)
                                             feeTx = WUFund.BillInternal(WUCreditTransaction, WFFund, depositFee, "Western Union Web Deposit Fee", Transaction.BillTypeEnum.WUDepositWebFee, 0, 0, modMisc.DateNow, modMisc.DateNow, "", 0, 0, 0, True, 0, True, True, Nothing, 0)
@@ -454,7 +454,7 @@ Partial Public Class LockdownService
                     Throw New Exception("Multiple Autoposting restrictions apply to today. This can cause issues with creating multiple invoices for the same posting.")
                 ElseIf rl.Count > 0 Then
                     Dim facilities As New FacilityList
-                    facilities.DBFind(FacilityList.DBFindEnum.OnlyActive, 0, True)
+                    facilities.DBFind(FacilityList.DBFindEnum.AllActive, 0, True)
 
                     ' With more than one active facility, a restriction with FacilityID 0 is
                     ' rejected.

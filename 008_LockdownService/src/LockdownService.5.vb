@@ -125,9 +125,9 @@ Partial Public Class LockdownService
                         Try
                             Dim importer As TFCreditImport = New TFCreditImport
                             importer.FileName = creditimportfile.FullName
-                            EventLogEntry("OrderVerificationCreditImport CreditImport.Import ", EventLogType.Trace)
-                            EventLogEntry("OrderVerificationCreditImport CreditImport.Import ", EventLogType.Config)
-                            LogToLog4Net("Importing: " & creditimportfile.FullName, EventLogType.Config, Log4NetLog)
+                            EventLogEntry("OrderVerificationCreditImport CreditImport.Import ", EventLogType.Debug)
+                            EventLogEntry("OrderVerificationCreditImport CreditImport.Import ", EventLogType.Information)
+                            LogToLog4Net("Importing: " & creditimportfile.FullName, EventLogType.Information, Log4NetLog)
                             importer.Import()
                             If creditimportfile.Exists Then
                                 If Not IO.Directory.Exists(IO.Path.Combine(diCredits.FullName, "Archive")) Then IO.Directory.CreateDirectory(IO.Path.Combine(diCredits.FullName, "Archive"))
@@ -278,10 +278,10 @@ Partial Public Class LockdownService
             ' LastFullResidentWebExport. Only this branch updates that stamp.
             If _InmatesWithRestrictions.ContainsKey(-1) OrElse (DateNow() - Globals.GlobalSettings.UserOptions.LastFullResidentWebExport).TotalHours >= 6 Then
                 '#17068 adding type to the collection.
-                RunResidentWebExport(LockdownTransfer.ILockdownTransferResidentUploadTypes.Unspecified, blnFullExport:=False)
+                RunResidentWebExport(LockdownTransfer.ILockdownTransferResidentUploadTypes.Standard, IsDifferential:=False)
                 Globals.GlobalSettings.UserOptions.LastFullResidentWebExport = DateNow()
             Else
-                RunResidentWebExport(LockdownTransfer.ILockdownTransferResidentUploadTypes.Unspecified, True)
+                RunResidentWebExport(LockdownTransfer.ILockdownTransferResidentUploadTypes.Standard, True)
             End If
         End If
 

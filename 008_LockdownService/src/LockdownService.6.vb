@@ -41,7 +41,7 @@ Partial Public Class LockdownService
                 ThisUserAuth.DBUpdate()
             Next
         Catch ex As Exception
-            EventLogEntry("Error during user auth cleanup", EventLogType.Exception, ex)
+            EventLogEntry("Error during user auth cleanup", EventLogType.Error, ex)
         End Try
 
         If Globals.GlobalSettings.UserOptions.CanteenResidentExportEnabled() Then
@@ -49,7 +49,7 @@ Partial Public Class LockdownService
             Try
                 Call CanteenResidentExport.Export()
             Catch ex As Exception
-                EventLogEntry("Canteen Resident export error: " & ex.ToString(), EventLogType.Exception)
+                EventLogEntry("Canteen Resident export error: " & ex.ToString(), EventLogType.Error)
             End Try
         End If
 
@@ -66,7 +66,7 @@ Partial Public Class LockdownService
                 CalbemexResidentExport.Export(AllResidents, Nothing, clCalbemexExport.ExportType.FullResidentList, DateTime.Now.ToString("MMddyyhhmmss") & ".csv")
                 Globals.GlobalSettings.UserOptions.LastCalbemexExport() = DateTime.Now
             Catch ex As Exception
-                EventLogEntry("Calbemex export error: " & ex.ToString(), EventLogType.Exception)
+                EventLogEntry("Calbemex export error: " & ex.ToString(), EventLogType.Error)
             End Try
         End If
 
@@ -78,7 +78,7 @@ Partial Public Class LockdownService
                 ResidentExport.Export()
                 Globals.GlobalSettings.UserOptions.LastCalrevelResidentExport() = DateTime.Now
             Catch ex As Exception
-                EventLogEntry("Calrevel Resident export error: " & ex.ToString(), EventLogType.Exception)
+                EventLogEntry("Calrevel Resident export error: " & ex.ToString(), EventLogType.Error)
             End Try
         End If
 
@@ -90,7 +90,7 @@ Partial Public Class LockdownService
                 ResidentExport.Export
                 Globals.GlobalSettings.UserOptions.LastTelmateBalanceExport() = DateTime.Now
             Catch ex As Exception
-                EventLogEntry("Telmate Balance Export Error: " & ex.ToString, EventLogType.Exception)
+                EventLogEntry("Telmate Balance Export Error: " & ex.ToString, EventLogType.Error)
             End Try
         End If
 
@@ -102,7 +102,7 @@ Partial Public Class LockdownService
                 ResidentExport.Export
                 Globals.GlobalSettings.UserOptions.LastTelmateProductExport() = DateTime.Now
             Catch ex As Exception
-                EventLogEntry("Telmate Product Export Error: " & ex.ToString, EventLogType.Exception)
+                EventLogEntry("Telmate Product Export Error: " & ex.ToString, EventLogType.Error)
             End Try
         End If
 
@@ -122,11 +122,11 @@ Partial Public Class LockdownService
                     Dim IO As ACECashlessIO = New ACECashlessIO
                     IO.Export()
                 Catch ex As Exception
-                    EventLogEntry("ACE Interface Error." & vbCrLf & ex.Message, EventLogType.Exception)
+                    EventLogEntry("ACE Interface Error." & vbCrLf & ex.Message, EventLogType.Error)
                 End Try
             Catch ex As Exception
 
-                EventLogEntry("ACE Interface Error." & vbCrLf & ex.Message, EventLogType.Exception)
+                EventLogEntry("ACE Interface Error." & vbCrLf & ex.Message, EventLogType.Error)
             End Try
         End If
 
@@ -155,7 +155,7 @@ Partial Public Class LockdownService
 
                 Globals.GlobalSettings.UserOptions.CalbemexRosterLastExport = DateTime.Now
             Catch ex As Exception
-                EventLogEntry("Calbemex roster export error: " & ex.ToString(), EventLogType.Exception)
+                EventLogEntry("Calbemex roster export error: " & ex.ToString(), EventLogType.Error)
             End Try
         End If
 
@@ -184,7 +184,7 @@ Partial Public Class LockdownService
                 CalbemexResidentExport.Export(Nothing, AllResidents)
                 Globals.GlobalSettings.UserOptions.LastCalbemexDebitExport() = DateTime.Now
             Catch ex As Exception
-                EventLogEntry("Calbemex Debit export error: " & ex.ToString(), EventLogType.Exception)
+                EventLogEntry("Calbemex Debit export error: " & ex.ToString(), EventLogType.Error)
             End Try
         End If
 
@@ -201,7 +201,7 @@ Partial Public Class LockdownService
                     Export.Export()
                     Globals.GlobalSettings.UserOptions.LastLatticeResidentExport = DateTime.Now
                 Catch ex As Exception
-                    EventLogEntry("Lattice Resident Export failure: " & ex.Message, EventLogType.Exception)
+                    EventLogEntry("Lattice Resident Export failure: " & ex.Message, EventLogType.Error)
                 End Try
             End If
         End If
@@ -221,7 +221,7 @@ Partial Public Class LockdownService
                     End If
                 End If
             Catch ex As Exception
-                EventLogEntry("Telmate Lobby Kiosk failure: " & ex.Message, EventLogType.Exception)
+                EventLogEntry("Telmate Lobby Kiosk failure: " & ex.Message, EventLogType.Error)
             End Try
         End If
 
@@ -248,7 +248,7 @@ Partial Public Class LockdownService
                     Globals.GlobalSettings.UserOptions.LastTelmateResidentExport = DateTime.Now
                 End If
             Catch ex As Exception
-                EventLogEntry("Telmate Resident Export failure: " & ex.Message, EventLogType.Exception)
+                EventLogEntry("Telmate Resident Export failure: " & ex.Message, EventLogType.Error)
             End Try
         End If
         If Globals.GlobalSettings.UserOptions.PGPEncryptPositivePay AndAlso (Globals.GlobalSettings.UserOptions.PositivePayFormat = TFFileIOBase.PositivePayFormats.AssuredPmtSysInc) Then
@@ -296,7 +296,7 @@ Partial Public Class LockdownService
 
                 CalrevelExport.Export(Nothing, "F"c)
             Catch ex As Exception
-                EventLogEntry("Calrevel deposit export error: " & ex.ToString(), EventLogType.Exception)
+                EventLogEntry("Calrevel deposit export error: " & ex.ToString(), EventLogType.Error)
             End Try
         End If
 
@@ -311,14 +311,14 @@ Partial Public Class LockdownService
                 ResidentExport.FileName = Path.Combine(Globals.GlobalSettings.UserOptions.WesternUnionResidentExportPath, Globals.GlobalSettings.Site.Code & ".csv")
                 ResidentExport.Export()
             Catch ex As Exception
-                EventLogEntry("Resident Export for MoneyGram failure: " & ex.Message, EventLogType.Exception)
+                EventLogEntry("Resident Export for MoneyGram failure: " & ex.Message, EventLogType.Error)
             End Try
         End If
 
         If Globals.GlobalSettings.UserOptions.WesternUnionResidentIOEnabled Then
             Try
                 Select Case Globals.GlobalSettings.UserOptions.WesternUnionResidentIOFileFormat
-                    Case UserOptions.WesternUnionFileFormatEnum.Traditional
+                    Case UserOptions.WesternUnionFileFormatEnum.Standard
                         Dim WesternUniondirDeposits As New DirectoryInfo(System.IO.Path.Combine(Globals.GlobalSettings.UserOptions.WesternUnionResidentIOPath, "Deposits"))
 
                         If Not System.IO.Directory.Exists(WesternUniondirDeposits.FullName) Then
@@ -336,7 +336,7 @@ Partial Public Class LockdownService
                                 ThisImport = New WesternUnionDepositImport
                                 ThisImport.FileName = DepositsFile.FullName
                                 ' The file is locked for the duration of the import.
-                                ThisImport.Import(TFFileIOBase.FileLockParameters.LockFileWhileImporting)
+                                ThisImport.Import(TFFileIOBase.FileLockParameters.Lock)
 
                                 ' Archived only if the file is still present after import.
                                 If DepositsFile.Exists Then
@@ -363,10 +363,10 @@ Partial Public Class LockdownService
                                     DepositsFile.MoveTo(Path.Combine(WesternUniondirDeposits.FullName, "Failures/" & DepositsFile.Name))
                                 End If
 
-                                EventLogEntry("Western Union Deposit Import Error in file " & DepositsFile.FullName & vbCrLf & ex.Message, EventLogType.Exception)
+                                EventLogEntry("Western Union Deposit Import Error in file " & DepositsFile.FullName & vbCrLf & ex.Message, EventLogType.Error)
                             End Try
                         Next
-                    Case UserOptions.WesternUnionFileFormatEnum.WADS
+                    Case UserOptions.WesternUnionFileFormatEnum.WesternUnionWADS
                         Dim WesternUniondirDeposits As New DirectoryInfo(System.IO.Path.Combine(Globals.GlobalSettings.UserOptions.WesternUnionResidentIOPath, "Deposits"))
 
                         If Not System.IO.Directory.Exists(WesternUniondirDeposits.FullName) Then
@@ -383,7 +383,7 @@ Partial Public Class LockdownService
                             Try
                                 ThisImport = New WesternUnionWADSDepositImport
                                 ThisImport.FileName = DepositsFile.FullName
-                                ThisImport.Import(TFFileIOBase.FileLockParameters.LockFileWhileImporting)
+                                ThisImport.Import(TFFileIOBase.FileLockParameters.Lock)
 
                                 If DepositsFile.Exists Then
                                     If Not IO.Directory.Exists(Path.Combine(WesternUniondirDeposits.FullName, "Archive")) Then
@@ -401,12 +401,12 @@ Partial Public Class LockdownService
                                     DepositsFile.MoveTo(Path.Combine(WesternUniondirDeposits.FullName, "Failures/" & DepositsFile.Name))
                                 End If
 
-                                EventLogEntry("Western Union Deposit WADS Import Error in file " & DepositsFile.FullName & vbCrLf & ex.Message, EventLogType.Exception)
+                                EventLogEntry("Western Union Deposit WADS Import Error in file " & DepositsFile.FullName & vbCrLf & ex.Message, EventLogType.Error)
                             End Try
                         Next
                 End Select
             Catch ex As Exception
-                EventLogEntry("Western Union Deposit Import Error: " & ex.ToString(), EventLogType.Exception)
+                EventLogEntry("Western Union Deposit Import Error: " & ex.ToString(), EventLogType.Error)
             End Try
         End If
 
@@ -434,7 +434,7 @@ Partial Public Class LockdownService
                 Try
                     ThisImport = New MoneyGramV2DepositImport()
                     ThisImport.FileName = Deposits.FullName
-                    ThisImport.Import(libLockdown.TFFileIOBase.FileLockParameters.LockFileWhileImporting)
+                    ThisImport.Import(libLockdown.TFFileIOBase.FileLockParameters.Lock)
 
                     If Deposits.Exists Then
                         If Not Directory.Exists(Path.Combine(Depositsdir.FullName, "Archive")) Then
@@ -452,7 +452,7 @@ Partial Public Class LockdownService
                         Deposits.MoveTo(Path.Combine(Depositsdir.FullName, "Failures/" & Deposits.Name))
                     End If
 
-                    EventLogEntry("MoneyGram V2 Deposit Import Error in file " & Deposits.FullName, EventLogType.Exception, ex)
+                    EventLogEntry("MoneyGram V2 Deposit Import Error in file " & Deposits.FullName, EventLogType.Error, ex)
                 End Try
             Next
         End If
@@ -495,7 +495,7 @@ Partial Public Class LockdownService
                             Directory.CreateDirectory(Path.Combine(dirACH.FullName, "Failures"))
                         End If
                         If file.Exists Then file.MoveTo(Path.Combine(dirACH.FullName, "Failures/" & file.Name))
-                        EventLogEntry("Caldenex Activity Import Error in file " & file.FullName, EventLogType.Exception, ex)
+                        EventLogEntry("Caldenex Activity Import Error in file " & file.FullName, EventLogType.Error, ex)
                     End Try
                 End If
             Next
@@ -510,7 +510,7 @@ Partial Public Class LockdownService
                 AllResidents.DBFind(True, FinancialEntityList.DBFindEnum.DBFind_AllEntitiesWithCalls, FinancialEntity.EntityGroupEnum.entLockdownClient)
                 Export.Export(AllResidents)
             Catch ex As Exception
-                EventLogEntry("Cysaria Export failure: " & ex.Message, EventLogType.Exception)
+                EventLogEntry("Cysaria Export failure: " & ex.Message, EventLogType.Error)
             End Try
         End If
 
@@ -521,7 +521,7 @@ Partial Public Class LockdownService
                     Dim Export As New InfinityDebitTimeResidentExport
                     Export.Export()
                 Catch ex As Exception
-                    EventLogEntry("Infinity Export failure: " & ex.Message, EventLogType.Exception)
+                    EventLogEntry("Infinity Export failure: " & ex.Message, EventLogType.Error)
                 End Try
 
                 ' The timestamp advances even when the export throws. After a failure the next
@@ -537,7 +537,7 @@ Partial Public Class LockdownService
 
                 IO.SynchronizeAccounts()
             Catch ex As Exception
-                EventLogEntry("RALSAVIA Interface failure: " & ex.Message, EventLogType.Exception)
+                EventLogEntry("RALSAVIA Interface failure: " & ex.Message, EventLogType.Error)
             End Try
         End If
 
@@ -547,7 +547,7 @@ Partial Public Class LockdownService
 
                 IO.SynchronizeAccounts()
             Catch ex As Exception
-                EventLogEntry("Syvedex Interface failure: " & ex.Message, EventLogType.Exception)
+                EventLogEntry("Syvedex Interface failure: " & ex.Message, EventLogType.Error)
             End Try
         End If
 
@@ -561,7 +561,7 @@ Partial Public Class LockdownService
                 ' event log through the Catch below.
                 If ErrorMessage.Length > 0 Then Throw New Exception(ErrorMessage)
             Catch ex As Exception
-                EventLogEntry("CSG Interface failure: " & ex.Message, EventLogType.Exception)
+                EventLogEntry("CSG Interface failure: " & ex.Message, EventLogType.Error)
             End Try
         End If
 
@@ -570,14 +570,14 @@ Partial Public Class LockdownService
                 Dim IO As New CTIPhoneInterface()
                 IO.SynchronizeAccounts()
             Catch ex As Exception
-                EventLogEntry("CTI Phone Interface failure: " & ex.Message, EventLogType.Exception)
+                EventLogEntry("CTI Phone Interface failure: " & ex.Message, EventLogType.Error)
             End Try
         End If
 
         ' This sync has no Try. An exception here leaves TenMinuteTasks, so none of the steps
         ' below run on this pass.
         If Globals.GlobalSettings.UserOptions.CysaRiaWSInterfaceEnabled Then
-            LogToLog4Net("Starting Cysaria WS Sync: " & DateTime.Now.ToString("MM/dd/yyyy hh:mm:ss.fff tt"), EventLogType.IO, Log4NetLog)
+            LogToLog4Net("Starting Cysaria WS Sync: " & DateTime.Now.ToString("MM/dd/yyyy hh:mm:ss.fff tt"), EventLogType.Information, Log4NetLog)
             _AllResidents.DBFind(True, FinancialEntityList.DBFindEnum.DBFind_AllEntitiesWithCalls, FinancialEntity.EntityGroupEnum.entLockdownClient)
             _AllResidents.DBFind(False, FinancialEntityList.DBFindEnum.DBFind_EntitiesThatCanMakeACallWithCompleteList, FinancialEntity.EntityGroupEnum.entLockdownClient, DateToday)
             _PinExportType = Globals.GlobalSettings.UserOptions.CysariaWSExportPINType
@@ -602,7 +602,7 @@ Partial Public Class LockdownService
             End If
 
             wsIO.CysariaWSSync()
-            LogToLog4Net("Ending Cysaria WS Sync: " & DateTime.Now.ToString("MM/dd/yyyy hh:mm:ss.fff tt"), EventLogType.IO, Log4NetLog)
+            LogToLog4Net("Ending Cysaria WS Sync: " & DateTime.Now.ToString("MM/dd/yyyy hh:mm:ss.fff tt"), EventLogType.Information, Log4NetLog)
         End If
 
         Try
@@ -624,10 +624,10 @@ Partial Public Class LockdownService
 
                 ' Sending over the file transfer service happens only after the CSV has been
                 ' written to the site folder.
-                If Globals.GlobalSettings.UserOptions.BasicRestrictionExportLOFTS Then FileTransfer.SendFile(BasicRestrictExport.FileName, Globals.GlobalSettings.Site.Code, Globals.GlobalSettings.UserOptions.WebserviceFileTransferEnabled, CStr(Globals.GlobalSettings.UserOptions.EmailSiteCode))
+                If Globals.GlobalSettings.UserOptions.BasicRestrictionExportLOFTS Then libLockdown.FileTransfer.SendFile(BasicRestrictExport.FileName, Globals.GlobalSettings.Site.Code, Globals.GlobalSettings.UserOptions.WebserviceFileTransferEnabled, CStr(Globals.GlobalSettings.UserOptions.EmailSiteCode))
             End If
         Catch ex As Exception
-            EventLogEntry("Problem exporting basic restriction information: " & ex.ToString, EventLogType.Exception)
+            EventLogEntry("Problem exporting basic restriction information: " & ex.ToString, EventLogType.Error)
         End Try
 
         If Globals.GlobalSettings.UserOptions.GenericInterfaceBillingEnabled Then
@@ -649,7 +649,7 @@ Partial Public Class LockdownService
                     Try
                         ThisImport = New GenericInterfaceBilling()
                         ThisImport.FileName = Billing.FullName
-                        ThisImport.Import(libLockdown.TFFileIOBase.FileLockParameters.LockFileWhileImporting)
+                        ThisImport.Import(libLockdown.TFFileIOBase.FileLockParameters.Lock)
 
                         If Billing.Exists Then
                             If Not Directory.Exists(Path.Combine(Billingdir.FullName, "Archive")) Then
@@ -669,11 +669,11 @@ Partial Public Class LockdownService
                             Billing.MoveTo(Path.Combine(Billingdir.FullName, "Failures/" & Billing.Name))
                         End If
 
-                        EventLogEntry("Generic Interface Billing error in file " & Billing.FullName & vbCrLf & ex.Message, EventLogType.Exception)
+                        EventLogEntry("Generic Interface Billing error in file " & Billing.FullName & vbCrLf & ex.Message, EventLogType.Error)
                     End Try
                 Next
             Catch ex As Exception
-                EventLogEntry("Generic Interface Billing error: " & ex.ToString(), EventLogType.Exception)
+                EventLogEntry("Generic Interface Billing error: " & ex.ToString(), EventLogType.Error)
             End Try
         End If
 
@@ -698,13 +698,13 @@ Partial Public Class LockdownService
                         If BillingFund IsNot Nothing Then
                             If Not BillingFund.CollectSalesTax Then
                                 ThisImport.BillingFund = BillingFund
-                                ThisImport.Import(TFFileIOBase.FileLockParameters.LockFileWhileImporting)
+                                ThisImport.Import(TFFileIOBase.FileLockParameters.Lock)
                                 ImportSuccess = True
                             Else
-                                EventLogEntry("Sales tax not supported with this billing interface.", EventLogType.Exception)
+                                EventLogEntry("Sales tax not supported with this billing interface.", EventLogType.Error)
                             End If
                         Else
-                            EventLogEntry("Missing Bellanex Billing Fund.", EventLogType.Exception)
+                            EventLogEntry("Missing Bellanex Billing Fund.", EventLogType.Error)
                         End If
                         If BillingFileTest.Exists AndAlso ImportSuccess Then
                             Try
@@ -715,11 +715,11 @@ Partial Public Class LockdownService
                                 ' plus ".txt", so repeated names do not collide in Archive.
                                 BillingFileTest.MoveTo(Path.Combine(archiveDir.FullName, Path.GetFileNameWithoutExtension(BillingFileTest.FullName) & "_" & DateTime.Now.ToString("yyyyMMdd_HHmmss") & BillingFileTest.Extension))
                             Catch ex As Exception
-                                EventLogEntry("Could Not Archive File: " & BillingFileTest.FullName & " because: " & ex.ToString, EventLogType.Exception)
+                                EventLogEntry("Could Not Archive File: " & BillingFileTest.FullName & " because: " & ex.ToString, EventLogType.Error)
                             End Try
                         End If
                     Catch ex As Exception
-                        EventLogEntry("Bellanex Billing Import Error: " & ex.Message, EventLogType.Exception)
+                        EventLogEntry("Bellanex Billing Import Error: " & ex.Message, EventLogType.Error)
                         ' Each failure appends the file name and message to this option, so
                         ' the text keeps growing across passes until something clears it.
                         Globals.GlobalSettings.UserOptions.BellanexBillingImportError() &= BillingFileTest.FullName & ":" & vbCrLf & ex.Message & vbCrLf
@@ -729,7 +729,7 @@ Partial Public Class LockdownService
                             BillingFileTest.MoveTo(Path.Combine(failureDir.FullName, Path.GetFileNameWithoutExtension(BillingFileTest.FullName) & "_" & DateTime.Now.ToString("yyyyMMdd_HHmmss") & BillingFileTest.Extension))
 
                         Catch ex2 As Exception
-                            EventLogEntry("Bellanex Billing Import could not move failed file to failure folder: " & ex.Message, EventLogType.Exception)
+                            EventLogEntry("Bellanex Billing Import could not move failed file to failure folder: " & ex.Message, EventLogType.Error)
                         End Try
                     End Try
                 Next
@@ -750,7 +750,7 @@ Partial Public Class LockdownService
                 ' The retry returns warning text. Nothing or an empty string means no
                 ' warnings.
                 strWarningMessage = objDaily.ProcessAutoTransactionsRetry()
-                If Not IsNothing(strWarningMessage) AndAlso strWarningMessage.Length > 0 Then EventLogEntry("Errors during AutoTransaction Processing: " & strWarningMessage, EventLogType.Exception)
+                If Not IsNothing(strWarningMessage) AndAlso strWarningMessage.Length > 0 Then EventLogEntry("Errors during AutoTransaction Processing: " & strWarningMessage, EventLogType.Error)
                 If Globals.GlobalSettings.UserOptions.AutoTransactionDateTimeFailed <> "1/1/1900 12:00:00 AM" Then
                     ' The alert fires only once failures have lasted over 3 hours. If the
                     ' first failure was at 08:00, every pass from just after 11:00 onward logs
@@ -763,7 +763,7 @@ Partial Public Class LockdownService
                 End If
             End If
         Catch ex As Exception
-            EventLogEntry("Auto Transaction Processing Retry Error: " + ex.ToString(), EventLogType.Exception)
+            EventLogEntry("Auto Transaction Processing Retry Error: " + ex.ToString(), EventLogType.Error)
         End Try
         'SD DOC Interface Updates
         Try
@@ -775,12 +775,12 @@ Partial Public Class LockdownService
                 IO.SynchronizeAccountUpdates(DateNow.AddMinutes(-10))
             End If
         Catch ex As Exception
-            EventLogEntry("Problem updating residents: " & ex.ToString, EventLogType.Exception)
+            EventLogEntry("Problem updating residents: " & ex.ToString, EventLogType.Error)
         End Try
 
         ' This figure is logged before resident charges and the remaining steps run, so it
         ' covers only the work above this line.
-        LogToLog4Net("Ten minute timer took " & DateTime.Now.Subtract(_TenMinTimer).TotalSeconds & " seconds to process", EventLogType.IO, Log4NetLog)
+        LogToLog4Net("Ten minute timer took " & DateTime.Now.Subtract(_TenMinTimer).TotalSeconds & " seconds to process", EventLogType.Information, Log4NetLog)
         ' -------Residence Fee------- '
         ProcessResidentCharges()
 
@@ -788,7 +788,7 @@ Partial Public Class LockdownService
             ProcessCallingRestrictionChanges()
 
         Catch ex As Exception
-            EventLogEntry("Process Calling Restriction Error: " & ex.ToString(), EventLogType.Exception)
+            EventLogEntry("Process Calling Restriction Error: " & ex.ToString(), EventLogType.Error)
         End Try
 
         'SD DOC Resident Export File
@@ -803,7 +803,7 @@ Partial Public Class LockdownService
                     Globals.GlobalSettings.UserOptions.SELROLORLastResidentExport = DateNow()
                 End If
             Catch ex As Exception
-                EventLogEntry("Problem exporting resident file: " & vbCrLf & ex.Message, EventLogType.Exception)
+                EventLogEntry("Problem exporting resident file: " & vbCrLf & ex.Message, EventLogType.Error)
             End Try
         End If
 
@@ -815,7 +815,7 @@ Partial Public Class LockdownService
                 BealsTimeRealTimeIO.SynchronizeAccounts()
             End If
         Catch ex As Exception
-            EventLogEntry("Problem with Renmeren Account Sync:  " & vbCrLf & ex.Message, EventLogType.Exception)
+            EventLogEntry("Problem with Renmeren Account Sync:  " & vbCrLf & ex.Message, EventLogType.Error)
         End Try
 
         Try
@@ -835,7 +835,7 @@ Partial Public Class LockdownService
             If AnyUpdates Then PreBookings.DBUpdate()
 
         Catch ex As Exception
-            EventLogEntry("Problem with pre-booking dates check:  " & vbCrLf & ex.Message, EventLogType.Exception)
+            EventLogEntry("Problem with pre-booking dates check:  " & vbCrLf & ex.Message, EventLogType.Error)
         End Try
 
 
@@ -879,12 +879,12 @@ Partial Public Class LockdownService
                                     ' either folder.
                                     Filename.MoveTo(Path.Combine(ArchiveDir.FullName, Path.GetFileNameWithoutExtension(Filename.FullName) & "_" & DateTime.Now.ToString("yyyyMMdd_HHmmss") & Filename.Extension))
                                 Catch ex As Exception
-                                    EventLogEntry("Could Not Archive File: " & Filename.FullName & " because: " & ex.ToString, EventLogType.Exception)
+                                    EventLogEntry("Could Not Archive File: " & Filename.FullName & " because: " & ex.ToString, EventLogType.Error)
                                 End Try
                             End If
                         End If
                     Catch ex As Exception
-                        EventLogEntry("Calendar Events Import Error: " & vbCrLf & ex.ToString, EventLogType.Exception)
+                        EventLogEntry("Calendar Events Import Error: " & vbCrLf & ex.ToString, EventLogType.Error)
 
                         If Filename.Exists Then
                             Try
@@ -892,13 +892,13 @@ Partial Public Class LockdownService
                                 If Not FailureDir.Exists Then FailureDir.Create()
                                 Filename.MoveTo(Path.Combine(FailureDir.FullName, Path.GetFileNameWithoutExtension(Filename.FullName) & "_" & DateTime.Now.ToString("yyyyMMdd_HHmmss") & Filename.Extension))
                             Catch ex2 As Exception
-                                EventLogEntry("Could not move file to failures: " & Filename.FullName & " because: " & ex2.ToString, EventLogType.Exception)
+                                EventLogEntry("Could not move file to failures: " & Filename.FullName & " because: " & ex2.ToString, EventLogType.Error)
                             End Try
                         End If
                     End Try    ' done with this file.
                 Next Filename
             Catch ex As Exception
-                EventLogEntry("Calendar Events Import Error: " & vbCrLf & ex.ToString, EventLogType.Exception)
+                EventLogEntry("Calendar Events Import Error: " & vbCrLf & ex.ToString, EventLogType.Error)
             End Try
         End If
 
@@ -931,12 +931,12 @@ Partial Public Class LockdownService
 
                                     Filename.MoveTo(Path.Combine(ArchiveDir.FullName, Path.GetFileNameWithoutExtension(Filename.FullName) & "_" & DateTime.Now.ToString("yyyyMMdd_HHmmss") & Filename.Extension))
                                 Catch ex As Exception
-                                    EventLogEntry("Could Not Archive File: " & Filename.FullName & " because: " & ex.ToString, EventLogType.Exception)
+                                    EventLogEntry("Could Not Archive File: " & Filename.FullName & " because: " & ex.ToString, EventLogType.Error)
                                 End Try
                             End If
                         End If
                     Catch ex As Exception
-                        EventLogEntry("Visitation Schedules Import Error: " & vbCrLf & ex.ToString, EventLogType.Exception)
+                        EventLogEntry("Visitation Schedules Import Error: " & vbCrLf & ex.ToString, EventLogType.Error)
 
 
                         If Filename.Exists Then
@@ -945,13 +945,13 @@ Partial Public Class LockdownService
                                 If Not FailureDir.Exists Then FailureDir.Create()
                                 Filename.MoveTo(Path.Combine(FailureDir.FullName, Path.GetFileNameWithoutExtension(Filename.FullName) & "_" & DateTime.Now.ToString("yyyyMMdd_HHmmss") & Filename.Extension))
                             Catch ex2 As Exception
-                                EventLogEntry("Could not move file to failures: " & Filename.FullName & " because: " & ex2.ToString, EventLogType.Exception)
+                                EventLogEntry("Could not move file to failures: " & Filename.FullName & " because: " & ex2.ToString, EventLogType.Error)
                             End Try
                         End If
                     End Try    ' done with this file.
                 Next Filename
             Catch ex As Exception
-                EventLogEntry("Visitation Schedules Import Error: " & vbCrLf & ex.ToString, EventLogType.Exception)
+                EventLogEntry("Visitation Schedules Import Error: " & vbCrLf & ex.ToString, EventLogType.Error)
             End Try
         End If
 
@@ -980,10 +980,10 @@ Partial Public Class LockdownService
                 LockdownTransferResponse = LockdownSvc.CloseResidentsNotInGUIDList(ResidentsGUIDList)
                 ' A rejected close is logged but not retried until the next pass.
                 If LockdownTransferResponse.Success = False Then
-                    EventLogEntry("Error closing inactive residents at 10 minute interval: " & LockdownTransferResponse.Message, EventLogType.Exception)
+                    EventLogEntry("Error closing inactive residents at 10 minute interval: " & LockdownTransferResponse.Message, EventLogType.Error)
                 End If
             Catch ex As Exception
-                EventLogEntry("Resident auto close failure: " & Environment.NewLine & ex.ToString, EventLogType.Exception)
+                EventLogEntry("Resident auto close failure: " & Environment.NewLine & ex.ToString, EventLogType.Error)
             End Try
         End If
 
@@ -1031,7 +1031,7 @@ Partial Public Class LockdownService
                     ' "C:\ACH2" does not pass as a prefix of "C:\ACH".
                     If Not ACHFilePath.StartsWith(ACHBasePath, StringComparison.OrdinalIgnoreCase) Then
                         TotalFile.Close()
-                        EventLogEntry("Failure checking for ACHs to download:" & Environment.NewLine & "Filename received from website is outside the ACH import folder. Saving not possible.", EventLogType.Exception)
+                        EventLogEntry("Failure checking for ACHs to download:" & Environment.NewLine & "Filename received from website is outside the ACH import folder. Saving not possible.", EventLogType.Error)
                     Else
                         ' FileMode.Create truncates an existing file of the same name, so a
                         ' repeated file name from the website replaces the earlier download.
@@ -1043,13 +1043,13 @@ Partial Public Class LockdownService
                         fsLoadFile.Close()
                     End If
                 ElseIf Not ACHDepositResponse.Success Then
-                    EventLogEntry("Failure checking for ACHs to download:" & Environment.NewLine & ACHDepositResponse.Message, EventLogType.Exception)
+                    EventLogEntry("Failure checking for ACHs to download:" & Environment.NewLine & ACHDepositResponse.Message, EventLogType.Error)
                 Else
-                    EventLogEntry("Failure checking for ACHs to download:" & Environment.NewLine & "No filename received from website. Saving not possible.", EventLogType.Exception)
+                    EventLogEntry("Failure checking for ACHs to download:" & Environment.NewLine & "No filename received from website. Saving not possible.", EventLogType.Error)
                 End If
             End If
         Catch ex As Exception
-            EventLogEntry("Failure checking for ACHs to download:" & Environment.NewLine & ex.ToString, EventLogType.Exception)
+            EventLogEntry("Failure checking for ACHs to download:" & Environment.NewLine & ex.ToString, EventLogType.Error)
         End Try
 
         'Deposit Info Download
@@ -1062,7 +1062,7 @@ Partial Public Class LockdownService
                 End If
             End If
         Catch ex As Exception
-            EventLogEntry("Failure checking for Deposit Info to download:" & Environment.NewLine & ex.ToString, EventLogType.Exception)
+            EventLogEntry("Failure checking for Deposit Info to download:" & Environment.NewLine & ex.ToString, EventLogType.Error)
         End Try
 
         'Message Download
@@ -1075,7 +1075,7 @@ Partial Public Class LockdownService
                 End If
             End If
         Catch ex As Exception
-            EventLogEntry("Failure checking for Messages to download:" & Environment.NewLine & ex.ToString, EventLogType.Exception)
+            EventLogEntry("Failure checking for Messages to download:" & Environment.NewLine & ex.ToString, EventLogType.Error)
         End Try
 
         'Check for feature changes once every 10 minutes.
@@ -1083,7 +1083,7 @@ Partial Public Class LockdownService
             ' The result is not used here.
             FeatureSetting.GetSettingsForFeature(LockdownTransactionsWeb.Features.CreditCardOnline)
         Catch ex As Exception
-            EventLogEntry("Failed retrieving settings from website: " & ex.Message, EventLogType.Exception)
+            EventLogEntry("Failed retrieving settings from website: " & ex.Message, EventLogType.Error)
         End Try
 
         'Start Tokenized Debit Card Altirix Rapid ACH 
@@ -1114,35 +1114,35 @@ Partial Public Class LockdownService
             'Call the service to upload the settings to the website
             lsService.SaveATMSettings(CurrentSiteSetting)
         Catch ex As Exception
-            EventLogEntry(ex.ToString, EventLogType.Exception)
+            EventLogEntry(ex.ToString, EventLogType.Error)
         End Try
 
         Try
-            EventLogEntry("Starting Resident Photo Import", EventLogType.General)
+            EventLogEntry("Starting Resident Photo Import", EventLogType.Information)
             ' Photo import, folder cleanup, product upload and top-off each have their own
             ' Try, so a failure in one does not stop the others.
             ImportResidentPhotos()
         Catch ex As Exception
-            EventLogEntry("Error Importing Resident Photos: " & ex.Message, EventLogType.Exception)
+            EventLogEntry("Error Importing Resident Photos: " & ex.Message, EventLogType.Error)
         End Try
 
         Try
             CleanupLockdownSharedFolderFiles()
         Catch ex As Exception
-            EventLogEntry("Error Cleaning up Lockdown Shared Folder Files: " & ex.Message, EventLogType.Exception)
+            EventLogEntry("Error Cleaning up Lockdown Shared Folder Files: " & ex.Message, EventLogType.Error)
         End Try
 
 
         Try
             UploadProducts()
         Catch ex As Exception
-            EventLogEntry("Error during UploadProducts: ", EventLogType.Exception, ex)
+            EventLogEntry("Error during UploadProducts: ", EventLogType.Error, ex)
         End Try
 
         Try
             WRDebitCardAutoTopOff()
         Catch ex As Exception
-            EventLogEntry("Error during WRDebitCardAutoTopOff: ", EventLogType.Exception, ex)
+            EventLogEntry("Error during WRDebitCardAutoTopOff: ", EventLogType.Error, ex)
         End Try
 
         If (Globals.GlobalSettings.UserOptions.SELROLORInterfaceEnabled AndAlso Globals.GlobalSettings.UserOptions.SELROLOREnableAutomaticSync AndAlso Not Globals.GlobalSettings.UserOptions.SDDOCATMMode) Then
@@ -1157,22 +1157,22 @@ Partial Public Class LockdownService
 
                 If Globals.GlobalSettings.UserOptions.SELROLORLastBalanceImport.Date < DateNow.Date AndAlso Globals.GlobalSettings.UserOptions.SELROLORAccountSyncTime().TimeOfDay < DateNow.TimeOfDay AndAlso (Globals.GlobalSettings.UserOptions.SELROLORSecondLastBalanceImport.Date < DateNow.Date AndAlso Globals.GlobalSettings.UserOptions.SELROLORSecondAccountSyncTime.TimeOfDay < DateNow.TimeOfDay) Then
                     bratevioBiDirectional.SynchronizeAccounts(BratevioBiDirectionalIO.BratevioSync.FirstSync)
-                    EventLogEntry("Account Sync 1 And Account Sync 2 Finished......", EventLogType.General)
+                    EventLogEntry("Account Sync 1 And Account Sync 2 Finished......", EventLogType.Information)
                     Globals.GlobalSettings.UserOptions.SELROLORSecondLastBalanceImport = DateNow()
                 Else
                     If Globals.GlobalSettings.UserOptions.SELROLORLastBalanceImport.Date < DateNow.Date AndAlso Globals.GlobalSettings.UserOptions.SELROLORAccountSyncTime().TimeOfDay < DateNow.TimeOfDay AndAlso Not Globals.GlobalSettings.UserOptions.SELROLORTestingSkipSync Then
                         bratevioBiDirectional.SynchronizeAccounts(BratevioBiDirectionalIO.BratevioSync.FirstSync)
-                        EventLogEntry("Account Sync 1 Finished......", EventLogType.General)
+                        EventLogEntry("Account Sync 1 Finished......", EventLogType.Information)
                     End If
                     If Globals.GlobalSettings.UserOptions.SELROLORSecondLastBalanceImport.Date < DateNow.Date AndAlso Globals.GlobalSettings.UserOptions.SELROLORSecondAccountSyncTime.TimeOfDay < DateNow.TimeOfDay AndAlso Not Globals.GlobalSettings.UserOptions.SELROLORTestingSkipSync Then
                         bratevioBiDirectional.SynchronizeAccounts(BratevioBiDirectionalIO.BratevioSync.SecondSync)
-                        EventLogEntry("Account Sync 2 Finished......", EventLogType.General)
+                        EventLogEntry("Account Sync 2 Finished......", EventLogType.Information)
                     End If
                 End If
 
 
             Catch ex As Exception
-                EventLogEntry("SD DOC Account Sync Error: " & vbCrLf & ex.Message, EventLogType.Exception)
+                EventLogEntry("SD DOC Account Sync Error: " & vbCrLf & ex.Message, EventLogType.Error)
             End Try
         End If
     End Sub

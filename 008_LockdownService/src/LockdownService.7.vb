@@ -24,7 +24,7 @@ Partial Public Class LockdownService
                 Catch ex As Exception
                     ' Only the message is logged. The exception is not rethrown, so the rest of
                     ' the pass continues.
-                    EventLogEntry("TALSALIA Interface failure: " & ex.Message, EventLogType.General_Error)
+                    EventLogEntry("TALSALIA Interface failure: " & ex.Message, EventLogType.Error)
                 End Try
             End If
         End If
@@ -36,9 +36,9 @@ Partial Public Class LockdownService
                 ' _InmatesWithRestrictions is passed through unchanged to each web export.
                 ResidentWebExportMgr.Export(UploadType, IsDifferential, _InmatesWithRestrictions)
                 ' IIf returns Object, so ToString is needed before it is joined into the message.
-                EventLogEntry("Resident " & IIf(IsDifferential, "differential", "full").ToString() & " web export" & Environment.NewLine & IIf(ResidentWebExportMgr.ExportedResidentCount > 0, "Number of Residents uploaded: " & ResidentWebExportMgr.ExportedResidentCount.ToString(), "No residents to upload.") & Environment.NewLine & "Time taken: " & ResidentWebExportMgr.ExportLengthInMilliseconds.ToString("F0") & "ms", EventLogType.Monitor_Information)
+                EventLogEntry("Resident " & IIf(IsDifferential, "differential", "full").ToString() & " web export" & Environment.NewLine & IIf(ResidentWebExportMgr.ExportedResidentCount > 0, "Number of Residents uploaded: " & ResidentWebExportMgr.ExportedResidentCount.ToString(), "No residents to upload.") & Environment.NewLine & "Time taken: " & ResidentWebExportMgr.ExportLengthInMilliseconds.ToString("F0") & "ms", EventLogType.Information)
             Catch ex As Exception
-                EventLogEntry("Resident " & IIf(IsDifferential, "differential", "full").ToString() & " web export failure: " & Environment.NewLine & ex.Message, EventLogType.General_Error)
+                EventLogEntry("Resident " & IIf(IsDifferential, "differential", "full").ToString() & " web export failure: " & Environment.NewLine & ex.Message, EventLogType.Error)
             End Try
         End If
     End Sub
@@ -49,7 +49,7 @@ Partial Public Class LockdownService
             Try
                 libLockdown.XMLResidentExport.RunResidentXMLExport()
             Catch ex As Exception
-                EventLogEntry("Resident XML Export failure: " & ex.Message, EventLogType.General_Error)
+                EventLogEntry("Resident XML Export failure: " & ex.Message, EventLogType.Error)
             End Try
         End If
     End Sub
@@ -83,6 +83,29 @@ Partial Public Class LockdownService
         _VendingMachineUpdates.Add(SiteCode)
         Debug.WriteLine("Downloaded vending machines for """ & SiteCode & """")
         _VendingMachineUpdate = True
+    End Sub
+
+    ''' <summary>
+    ''' The imports below report the size of their file to the debug log, and the vendor product and
+    ''' price imports log their completion.
+    ''' </summary>
+    Private Sub Import_MaximumChanged(Max As Long) Handles _ProductImport.MaximumChanged, _TFProductImport.MaximumChanged, _TFVendImport.MaximumChanged, _VendorProductImport.MaximumChanged
+        LogToLog4Net("Importing " & Max & " lines", EventLogType.Debug, Log4NetLog)
+    End Sub
+
+    Private _NewVendorProducts As Integer
+
+    Private Sub _VendorProductImport_NewProductCreated() Handles _VendorProductImport.NewProductCreated
+        _NewVendorProducts += 1
+    End Sub
+
+    Private Sub _VendorProductImport_ImportComplete() Handles _VendorProductImport.ImportComplete
+        EventLogEntry("Vendor product import complete: " & _NewVendorProducts & " new products.", EventLogType.Information)
+        _NewVendorProducts = 0
+    End Sub
+
+    Private Sub _PriceListImport_ImportComplete() Handles _PriceListImport.ImportComplete
+        EventLogEntry("Vendor pricing import complete.", EventLogType.Information)
     End Sub
 
     ''' <summary>
@@ -366,7 +389,7 @@ Partial Public Class LockdownService
             ' Unlike the product and vending imports, a failure here also clears the update flag.
             ' The file has already been moved to Failures, so there is nothing left to retry.
             _VendorProductUpdate = False
-            EventLogEntry("Automatic vendor product import failed: " & ex.Message, EventLogType.General_Error)
+            EventLogEntry("Automatic vendor product import failed: " & ex.Message, EventLogType.Error)
         End Try
     End Sub
 

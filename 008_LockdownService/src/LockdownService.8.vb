@@ -8,8 +8,6 @@ Imports libLockdown.Globals
 Partial Public Class LockdownService
   Inherits ServiceBase
 
-  Private Property _PriceListImport As TFPriceListIO
-
 #Region "Cycle Methods"
 
 #Region "Update Methods"

@@ -40,7 +40,7 @@ Partial Public Class LockdownService
                     ' minutes have passed since posting. One posted at 14:00 becomes eligible from
                     ' 14:10. Combos on ACH-only bank accounts are never funded here.
                     If tDebitCard.Detail.RemoteLoadTransID <> "" AndAlso tDebitCard.DatePosted.AddMinutes(10) <= Date.Now Then
-                        DoFunds = Not GlobalSettings.BankAccountsAll.Find(BankAccountList.FindEnum.ListIndex, tDebitCard.BankAccountID).ACHOnly
+                        DoFunds = Not GlobalSettings.BankAccountsAll.Find(BankAccountList.FindEnum.ByID, tDebitCard.BankAccountID).ACHOnly
                     Else
                         ' Combos that are not yet eligible are only skipped. They are picked up
                         ' again on later passes for as long as they remain uncleared.
@@ -65,7 +65,7 @@ Partial Public Class LockdownService
 
         'Set the Positive Pay Export Time for the next day
         If Date.Now > GlobalSettings.UserOptions.PositivePayExportTime Then
-            If GlobalSettings.UserOptions.PositivePayFormat = TFFileIOBase.PositivePayFormats.BankOfAmerica Then
+            If GlobalSettings.UserOptions.PositivePayFormat = TFFileIOBase.PositivePayFormats.BOA Then
                 Dim pp As New PositivePayBankOfAmerica
                 Dim TransactionList As New TransactionList
                 ' Takes unsent checks dated from one day before the export time up to the export
@@ -400,7 +400,7 @@ Partial Public Class LockdownService
             TransactionList.DBFind(True, TransactionList.DBFindEnum.PPLockdownCashDrawer, GlobalSettings.CashDrawer.BankAccountID)
             If TransactionList.Count > 0 Then
                 LogToLog4Net("In export loop", EventLogType.Debug, Log4NetLog)
-                strAccountNumber = GlobalSettings.BankAccountsAll.Find(BankAccountList.FindEnum.ListIndex, TransactionList.Item(0).BankAccountID).AccountNumber.ToString()
+                strAccountNumber = GlobalSettings.BankAccountsAll.Find(BankAccountList.FindEnum.ByID, TransactionList.Item(0).BankAccountID).AccountNumber.ToString()
                 ' The file is named from the first check's bank account number with its last
                 ' character dropped, after a fixed "6098 H" prefix. Account 123456789 gives "6098
                 ' H12345678.txt". The account number must have at least one character, or
@@ -414,7 +414,7 @@ Partial Public Class LockdownService
 
         'WELSALIX Harris Bank
         If Date.Now > GlobalSettings.UserOptions.PositivePayExportTime Then
-            If GlobalSettings.UserOptions.PositivePayFormat = TFFileIOBase.PositivePayFormats.WELSALIXHarris Then
+            If GlobalSettings.UserOptions.PositivePayFormat = TFFileIOBase.PositivePayFormats.WELSALIXHarrisBank Then
                 Dim pp As New PositivePayWELSALIXHarrisBank
                 Dim TransactionList As New TransactionList
                 TransactionList.DBFind(True, TransactionList.DBFindEnum.PPLockdownCashDrawer, GlobalSettings.CashDrawer.BankAccountID)
@@ -429,7 +429,7 @@ Partial Public Class LockdownService
         'National Exchange Bank
         If Date.Now > GlobalSettings.UserOptions.PositivePayExportTime Then
             ' National Exchange also requires EnableAutoExport, tested here inside the time check.
-            If GlobalSettings.UserOptions.PositivePayFormat = TFFileIOBase.PositivePayFormats.NationalExchangeBank AndAlso GlobalSettings.UserOptions.EnableAutoExport Then
+            If GlobalSettings.UserOptions.PositivePayFormat = TFFileIOBase.PositivePayFormats.NationalExchange AndAlso GlobalSettings.UserOptions.EnableAutoExport Then
                 Dim pp As New PositivePayNationalExchange
                 Dim TransactionList As New TransactionList
 
@@ -457,7 +457,7 @@ Partial Public Class LockdownService
             TransactionList.DBFind(True, TransactionList.DBFindEnum.PPLockdownCashDrawer, GlobalSettings.CashDrawer.BankAccountID)
             If TransactionList.Count > 0 Then
                 LogToLog4Net("In export loop", EventLogType.Debug, Log4NetLog)
-                strAccountNumber = GlobalSettings.BankAccountsAll.Find(BankAccountList.FindEnum.ListIndex, TransactionList.Item(0).BankAccountID).AccountNumber.ToString()
+                strAccountNumber = GlobalSettings.BankAccountsAll.Find(BankAccountList.FindEnum.ByID, TransactionList.Item(0).BankAccountID).AccountNumber.ToString()
                 ' Same naming as Associated Bank without the prefix: account 123456789 gives
                 ' 12345678.txt.
                 pp.FileName = Path.Combine(strExportFolder, strAccountNumber.Substring(0, strAccountNumber.Length - 1) & ".txt")
@@ -480,7 +480,7 @@ Partial Public Class LockdownService
 
             TransactionList.DBFind(True, TransactionList.DBFindEnum.PPLockdownCashDrawer, GlobalSettings.CashDrawer.BankAccountID)
             If TransactionList.Count > 0 Then
-                strAccountNumber = GlobalSettings.BankAccountsAll.Find(BankAccountList.FindEnum.ListIndex, TransactionList.Item(0).BankAccountID).AccountNumber.ToString()
+                strAccountNumber = GlobalSettings.BankAccountsAll.Find(BankAccountList.FindEnum.ByID, TransactionList.Item(0).BankAccountID).AccountNumber.ToString()
                 pp.FileName = Path.Combine(strExportFolder, strAccountNumber.Substring(0, strAccountNumber.Length - 1) & ".txt")
                 pp.Checks = TransactionList
                 pp.Export(True)
@@ -517,7 +517,7 @@ Partial Public Class LockdownService
                         Dim ciSInterface As New CalrevelWVInterface
                         ciSInterface.FileName = fiOrderFile.FullName
                         ciSInterface.BillingFund = GlobalSettings.SiteFunds.Find(GlobalSettings.UserOptions.DefaultSaleEntityID)
-                        ciSInterface.Import(TFFileIOBase.FileLockParameters.LockFile)
+                        ciSInterface.Import(TFFileIOBase.FileLockParameters.Lock)
                         If fiOrderFile.Exists Then
                             Try
                                 Dim dirArchive As New DirectoryInfo(Path.Combine(GlobalSettings.UserOptions.WVOrderImportFolder, "Archive"))
@@ -568,7 +568,7 @@ Partial Public Class LockdownService
                         Dim ciSInterface As New GenericExternalBillingIO
                         ciSInterface.FileName = fiFile.FullName
                         ciSInterface.BillingFund = GlobalSettings.SiteFunds.Find(GlobalSettings.UserOptions.DefaultSaleEntityID)
-                        ciSInterface.Import(TFFileIOBase.FileLockParameters.LockFile)
+                        ciSInterface.Import(TFFileIOBase.FileLockParameters.Lock)
                         If fiFile.Exists Then
                             Try
                                 Dim dirArchive As New DirectoryInfo(Path.Combine(GlobalSettings.UserOptions.GenericBillingImportFolder, "Archive"))
@@ -614,7 +614,7 @@ Partial Public Class LockdownService
                         Try
                             Dim ImportFile As New ResidentDepositImport
                             ImportFile.FileName = fiFile.FullName
-                            ImportFile.Import(TFFileIOBase.FileLockParameters.LockFile)
+                            ImportFile.Import(TFFileIOBase.FileLockParameters.Lock)
                             If fiFile.Exists Then
                                 fiFile.Delete()
                             End If
@@ -653,7 +653,7 @@ Partial Public Class LockdownService
                         Try
                             Dim SettlementIO As New AutoSettlementIO
                             SettlementIO.FileName = fiFile.FullName
-                            SettlementIO.Import(TFFileIOBase.FileLockParameters.LockFile)
+                            SettlementIO.Import(TFFileIOBase.FileLockParameters.Lock)
                             If fiFile.Exists Then
                                 Try
                                     Dim dirArchive As New DirectoryInfo(Path.Combine(GlobalSettings.UserOptions.ACHImportFolder, "Archive"))
@@ -723,7 +723,7 @@ Partial Public Class LockdownService
                         [Interface] = New WVCalrevelInterface
                         [Interface].FileName = fiFile.FullName
 
-                        [Interface].Import(TFFileIOBase.FileLockParameters.LockFile)
+                        [Interface].Import(TFFileIOBase.FileLockParameters.Lock)
                         If fiFile.Exists Then
                             Try
                                 Dim dirArchive As New DirectoryInfo(Path.Combine(GlobalSettings.UserOptions.WVOrderImportFolder, "Archive"))
@@ -789,7 +789,7 @@ Partial Public Class LockdownService
                         Try
                             [Interface] = New OdysseyCommissaryInterface
                             [Interface].FileName = tFile2.FullName
-                            [Interface].Import(TFFileIOBase.FileLockParameters.LockFile)
+                            [Interface].Import(TFFileIOBase.FileLockParameters.Lock)
                             ' The name is recorded only after a successful import. A failed file
                             ' is retried on every pass until it imports or a newer file arrives.
                             GlobalSettings.UserOptions.OdysseyLastFileName = tFile2.Name
@@ -815,7 +815,7 @@ Partial Public Class LockdownService
                         If DateNow.Subtract(fiFile.CreationTime).TotalMinutes > 2 Then
                             Dim ciSinterface As New AlvoZaMoneyOrderDepositIO
                             ciSinterface.FileName = fiFile.FullName
-                            ciSinterface.Import(TFFileIOBase.FileLockParameters.LockFile)
+                            ciSinterface.Import(TFFileIOBase.FileLockParameters.Lock)
                             If fiFile.Exists Then
 
                                 If Not Directory.Exists(Path.Combine(dirList.FullName, "Archive")) Then
@@ -863,7 +863,7 @@ Partial Public Class LockdownService
                                 HashList = New clDebitCardHashListFromFile 'This loads a list of the data from the ACH file
                                 HashList.DebitCardCompany = clDebitCardHashListFromFile.DebitCardCompanyType.Caldenex
                                 HashList.FileName = fiFile.FullName
-                                HashList.Import(TFFileIOBase.FileLockParameters.LockFile)
+                                HashList.Import(TFFileIOBase.FileLockParameters.Lock)
                             Catch ex As Exception
                                 ' ''# If we can't open the file, there is a chance that it is a Caldenex ACH file that contains only data from Rapid Reload.
                                 ' ''# We don't want to process that for Caldenex based on Bug: 6972 Single Caldenex ACH File
@@ -880,7 +880,7 @@ Partial Public Class LockdownService
                                 Import.ProxyInList = HashList.ProxyInList
                                 Import.ForceProcessFullQuery = HashList.ForceProcessFullQuery
                                 Import.FileName = fiFile.FullName
-                                Import.Import(TFFileIOBase.FileLockParameters.LockFile)
+                                Import.Import(TFFileIOBase.FileLockParameters.Lock)
                             Else
                                 EventLogEntry("Caldenex ACH Import: " & fiFile.FullName & " is empty. Moving to archive.", EventLogType.Information)
                             End If
@@ -925,9 +925,9 @@ Partial Public Class LockdownService
                             Try
                                 Try
                                     HashList = New clDebitCardHashListFromFile
-                                    HashList.DebitCardCompany = clDebitCardHashListFromFile.DebitCardCompanyType.TransysaRapid
+                                    HashList.DebitCardCompany = clDebitCardHashListFromFile.DebitCardCompanyType.Rapid
                                     HashList.FileName = fiFile.FullName
-                                    HashList.Import(TFFileIOBase.FileLockParameters.LockFile)
+                                    HashList.Import(TFFileIOBase.FileLockParameters.Lock)
                                 Catch ex As Exception
                                     ' ''# If we can't open the file, there is a chance that it is a Caldenex ACH file that contains only data from Rapid Reload.
                                     ' ''# We don't want to process that for Caldenex based on Bug: 6972 Single Caldenex ACH File
@@ -940,7 +940,7 @@ Partial Public Class LockdownService
                                     Import.HashInList = HashList.HashInList
                                     Import.ForceProcessFullQuery = HashList.ForceProcessFullQuery
                                     Import.FileName = fiFile.FullName
-                                    Import.Import(TFFileIOBase.FileLockParameters.LockFile)
+                                    Import.Import(TFFileIOBase.FileLockParameters.Lock)
                                 Else
                                     EventLogEntry("Rapid ACH Import: " & fiFile.FullName & " is empty. Moving to archive.", EventLogType.Information)
                                 End If
@@ -1059,7 +1059,7 @@ Partial Public Class LockdownService
                         GlobalSettings.Database.JoinTransaction()
                         ACHImport = New ACHBatchImport
                         ACHImport.FileName = fiFile.FullName
-                        ACHImport.Import(TFFileIOBase.FileLockParameters.LockFile)
+                        ACHImport.Import(TFFileIOBase.FileLockParameters.Lock)
 
                         If fiFile.Exists Then
                             fiFile.Delete()
@@ -1113,7 +1113,7 @@ Partial Public Class LockdownService
                         impACHDeposit.Import(LocalStream) 'need to pass stream
                         GlobalSettings.Database.CommitTransaction()
 
-                        EventLogEntry("ACH Deposit Import with Batch date of " & impACHDeposit.ACHBatchDate & " succeeded.", EventLogType.Success)
+                        EventLogEntry("ACH Deposit Import with Batch date of " & impACHDeposit.ACHBatchDate & " succeeded.", EventLogType.Information)
                     Catch exDup As DuplicateACHException
                         EventLogEntry("The ACH deposit has been previously imported.", EventLogType.Warning)
                         GlobalSettings.Database.RollbackTransaction()
@@ -1167,7 +1167,7 @@ Partial Public Class LockdownService
                     ' Import reports problems as returned text as well as by throwing. A file is
                     ' archived only when that text is empty, so a file with reported errors stays
                     ' in the folder and is read again on every pass.
-                    ErrorText = rImport.Import(TFFileIOBase.FileLockParameters.LockFile)
+                    ErrorText = rImport.Import(TFFileIOBase.FileLockParameters.Lock)
                     If fi.Exists() AndAlso ErrorText.Length = 0 Then
                         Dim DirArchive As New DirectoryInfo(Path.Combine(dirList.FullName, "Archive"))
                         If Not DirArchive.Exists Then
@@ -1195,7 +1195,7 @@ Partial Public Class LockdownService
             Next
         End If
 
-        If GlobalSettings.UserOptions.CurrentReconciliationImport = TFFileIOBase.ReconcileImportFormats.FirstSourceAutoReconcile Then
+        If GlobalSettings.UserOptions.CurrentReconciliationImport = TFFileIOBase.ReconcileImportFormats.FirstSource Then
             Dim dirList As New DirectoryInfo(GlobalSettings.UserOptions.ReconciliationIMportPath)
             Dim fi As FileInfo
             Dim ErrorText As String = ""
@@ -1206,7 +1206,7 @@ Partial Public Class LockdownService
                     rImport.FileName = fi.FullName
                     ' Non-empty error text leaves the file in place to be read again on the next
                     ' pass.
-                    ErrorText = rImport.Import(TFFileIOBase.FileLockParameters.LockFile)
+                    ErrorText = rImport.Import(TFFileIOBase.FileLockParameters.Lock)
                     If fi.Exists() AndAlso ErrorText.Length = 0 Then
                         Dim DirArchive As New DirectoryInfo(Path.Combine(dirList.FullName, "Archive"))
                         If Not DirArchive.Exists Then
@@ -1228,7 +1228,7 @@ Partial Public Class LockdownService
                 End Try
             Next
         End If
-        If GlobalSettings.UserOptions.CurrentReconciliationImport = TFFileIOBase.ReconcileImportFormats.FNBACCVendor Then
+        If GlobalSettings.UserOptions.CurrentReconciliationImport = TFFileIOBase.ReconcileImportFormats.FNB Then
             Dim dirList As New DirectoryInfo(GlobalSettings.UserOptions.ReconciliationIMportPath)
             Dim fi As FileInfo
             Dim ErrorText As String = ""
@@ -1237,7 +1237,7 @@ Partial Public Class LockdownService
                 Try
                     rImport = New FNBAutoReconcileImport
                     rImport.FileName = fi.FullName
-                    ErrorText = rImport.Import(TFFileIOBase.FileLockParameters.LockFile)
+                    ErrorText = rImport.Import(TFFileIOBase.FileLockParameters.Lock)
                     ' Same rule as UMB: archived only when Import returns no error text, and any
                     ' text that comes back is logged.
                     If fi.Exists() AndAlso ErrorText.Length = 0 Then

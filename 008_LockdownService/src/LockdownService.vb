@@ -217,12 +217,9 @@ Partial Public Class LockdownService
     End Sub
 
     Private Sub SetUpProxyService(ProxyServerAddress As String, ProxyPort As Integer, Optional IsHttps As Boolean = False)
-        ' The token only stops the task if it is cancelled before the task starts. SetUpProxyHost
-        ' itself is not given the token. The token source is made once per instance, so after
-        ' TearDownProxyService any later call here never runs.
-        Task.Factory.StartNew(Sub()
-                                  libLockdown.ProxyHost.SetUpProxyHost(ProxyServerAddress, ProxyPort, IsHttps:=IsHttps)
-                              End Sub, _proxyHostCancellationToken.Token)
+        ' The host runs until TearDownProxyService cancels the token. The token source is made once
+        ' per instance, so after TearDownProxyService any later call here never runs.
+        StartProxyHost(ProxyServerAddress, ProxyPort, IsHttps)
     End Sub
 
     Private Sub TearDownProxyService()
