@@ -61,10 +61,6 @@ Public Interface IComAppDebitService
     Function CollectPurchase(ByVal ProxySecurityToken As String, ByVal Endpoint As String, ByVal PhoneNumber As String, ByVal FacilityCode As String, ByVal Address1 As String, ByVal Address2 As String, ByVal City As String, ByVal State As String, ByVal ZipCode As String, ByVal FirstName As String, ByVal LastName As String, AmountInCents As Integer, ByVal TransactionID As String) As ComAppDebitTimeProxy.ResponseObject
 End Interface
 
-Public Interface IEdovoDebitTime
-    Function ResidentRelease(SecurityToken As String, RemoteToken As String, ResidentID As String, Endpoint As String) As EdovoDebitTimeProxy.EdovoRefundResidentResponse
-End Interface
-
 Public Interface ISyvedexDebitTime
     Function SynchronizeAccounts(ByVal EncryptedAnswer As String, ByVal EmailCode As Integer, ByVal Endpoint As String, ByVal AuthObject As SyvedexDebitTimeProxy.LanlaLinAuthenticationModel, ByVal Residents As SyvedexDebitTimeProxy.ArrayOfLanlaLinResidentModel) As SyvedexDebitTimeProxy.ArrayOfLanlaLinResponseModel
     Function UpdateAccount(ByVal EncryptedAnswer As String, ByVal EmailCode As Integer, ByVal Endpoint As String, ByVal AuthObject As SyvedexDebitTimeProxy.LanlaLinAuthenticationModel, ByVal Resident As SyvedexDebitTimeProxy.LanlaLinResidentModel) As SyvedexDebitTimeProxy.LanlaLinResponseModel
@@ -75,15 +71,6 @@ Public Interface ISyvedexDebitTime
     ''' </summary>
     Function DebitPurchase(ByVal EncryptedAnswer As String, ByVal EmailCode As Integer, ByVal Endpoint As String, ByVal AuthObject As SyvedexDebitTimeProxy.LanlaLinAuthenticationModel, ResidentID As String, AmountInCents As Integer, TransactionID As Integer) As SyvedexDebitTimeProxy.LanlaLinResponseModel
     Function DebitRefund(ByVal EncryptedAnswer As String, ByVal EmailCode As Integer, ByVal Endpoint As String, ByVal AuthObject As SyvedexDebitTimeProxy.LanlaLinAuthenticationModel, ResidentID As String, TransactionID As Integer) As SyvedexDebitTimeProxy.LanlaLinResponseModel
-End Interface
-
-Public Interface IFacilityAchService
-    ''' <summary>
-    ''' Amount is an Integer, while SettlementGuid and TransactionID are separate identifiers.
-    ''' Both are passed on every upload.
-    ''' </summary>
-    Function UploadSettlement(SourceAccount As String, SourceRouting As String, DestinationAccount As String, DestinationRouting As String, Amount As Integer, DatePosted As DateTime, Type As FacilityAch.TransTypes, SettlementGuid As Guid, TransactionID As Integer) As FacilityAch.UploadSettlementResponse
-    Function BatchImported(BatchGuid As Guid) As Boolean
 End Interface
 
 Public Interface IGTLICMPinService
@@ -398,14 +385,6 @@ Public Interface IZenriVio
 #End Region
 
 
-End Interface
-
-Public Interface IGenericProxyService
-    ''' <summary>
-    ''' The result is a MemoryStream, so the whole response is held in memory before the caller
-    ''' reads it.
-    ''' </summary>
-    Function GetHttpStream(Token As String, URL As String) As System.IO.MemoryStream
 End Interface
 
 Public Interface ILegacyInmateService

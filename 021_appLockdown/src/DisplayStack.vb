@@ -288,24 +288,24 @@ Public Class DisplayStack
             Case DisplayScreenEnum.BondPrinting : Return New ucBondPrinting
             Case DisplayScreenEnum.BondSweep : Return New ucBondSweep
             Case DisplayScreenEnum.BondSweepAdvanced : Return CreateByName("ucBondSweepAdvanced")
-            Case DisplayScreenEnum.CashDrawer : Return CreateByName("ucCashDrawer")
-            Case DisplayScreenEnum.CashDrawerPrint : Return CreateByName("ucCashDrawerPrint")
+            Case DisplayScreenEnum.CashDrawer : Return New ucCashDrawer
+            Case DisplayScreenEnum.CashDrawerPrint : Return New ucCashDrawerPrint
             Case DisplayScreenEnum.CheckDesigner : Return New ucCheckDesigner
-            Case DisplayScreenEnum.CheckReconcile : Return CreateByName("ucCheckReconcile")
+            Case DisplayScreenEnum.CheckReconcile : Return New ucCheckReconcile
             Case DisplayScreenEnum.CheckRegister : Return New ucCheckRegister
             Case DisplayScreenEnum.CustomerInvoices : Return New ucINVInvoicePrinting
-            Case DisplayScreenEnum.CustomerOrders : Return CreateByName("ucINVCustomerOrders")
+            Case DisplayScreenEnum.CustomerOrders : Return New ucINVCustomerOrders
             Case DisplayScreenEnum.CustomerPrices : Return New ucINVPriceLists
             Case DisplayScreenEnum.Customers : Return New ucINVCustomers
             Case DisplayScreenEnum.DebitCardReports : Return New ucDebitCardReports
             Case DisplayScreenEnum.DebtWriteoff : Return New ucDebtWriteoff
             Case DisplayScreenEnum.Deposit : Return New ucDeposit
             Case DisplayScreenEnum.ElectronicMonitoringReports : Return New ucElectronicMonitoringReports
-            Case DisplayScreenEnum.FixTransaction : Return CreateByName("ucFixTransaction")
+            Case DisplayScreenEnum.FixTransaction : Return New ucFixTransaction
             Case DisplayScreenEnum.FundPrinting : Return New ucFundPrinting
             Case DisplayScreenEnum.FundSweep : Return New ucFundSweep
             Case DisplayScreenEnum.GroupPay : Return New ucGroupPay
-            Case DisplayScreenEnum.GroupReceipt : Return CreateByName("ucGroupReceipt")
+            Case DisplayScreenEnum.GroupReceipt : Return New ucGroupReceipt
             Case DisplayScreenEnum.HelpCenter : Return New ucHelpCenter
             Case DisplayScreenEnum.InmateVisitReports : Return New ucInmateVisitLog
             Case DisplayScreenEnum.InventoryAdjustmentEdit : Return New ucINVAdjustmentEdit
@@ -313,7 +313,7 @@ Public Class DisplayStack
             Case DisplayScreenEnum.InventoryCustomerPeriodPrinting : Return New ucINVCustomerPeriodPrinting
             Case DisplayScreenEnum.InventoryLocations : Return New ucINVInventories
             Case DisplayScreenEnum.InventoryPrinting : Return CreateByName("ucINVPrinting")
-            Case DisplayScreenEnum.InventoryReorderPoints : Return CreateByName("ucINVReorderPoints")
+            Case DisplayScreenEnum.InventoryReorderPoints : Return New ucINVReorderPoints
             Case DisplayScreenEnum.InventorySalesPrinting : Return New ucINVSalesPrinting
             Case DisplayScreenEnum.InventoryTransactionReports : Return New ucINVTransactionReports
             Case DisplayScreenEnum.InvoicePrinting : Return New ucInvoicePrinting
@@ -345,7 +345,7 @@ Public Class DisplayStack
             Case DisplayScreenEnum.ReleaseGroupList : Return New ucReleaseGroup2
             Case DisplayScreenEnum.ReportViewer : Return New ucReportViewer
             Case DisplayScreenEnum.ResidentBalancePrinting : Return New ucResBalancePrinting
-            Case DisplayScreenEnum.ResidentDebtCollection : Return CreateByName("ucResidentDebtCollection")
+            Case DisplayScreenEnum.ResidentDebtCollection : Return New ucResidentDebtCollection
             Case DisplayScreenEnum.ResidentDebtCollectionList : Return New ucResidentDebtCollectionList
             Case DisplayScreenEnum.ResidentEdit : Return New ucInmate
             Case DisplayScreenEnum.ResidentForfeiture : Return New ucResidentForfeiture

@@ -11,27 +11,27 @@ Partial Class frmAdminOptions
     Friend WithEvents UltraLabel73 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents chkBellanexBillImportEnabled As Infragistics.Win.UltraWinEditors.UltraCheckEditor
     Friend WithEvents UltraLabel74 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents cmdCraigheadBondImportFolder As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents txtCraigheadBondImportFolder As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents cmdPeltaviaBondImportFolder As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents txtPeltaviaBondImportFolder As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents UltraLabel75 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents chkCraigheadBondImportEnabled As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkPeltaviaBondImportEnabled As Infragistics.Win.UltraWinEditors.UltraCheckEditor
     Friend WithEvents UltraLabel76 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents cmdScottBondImportFolder As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents txtScottBondImportFolder As Infragistics.Win.UltraWinEditors.UltraTextEditor
-    Friend WithEvents chkScottBondImportEnabled As Infragistics.Win.UltraWinEditors.UltraCheckEditor
-    Friend WithEvents cmdHDOCOrderExportTemplateSummary As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdFenmenixBondImportFolder As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents txtFenmenixBondImportFolder As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents chkFenmenixBondImportEnabled As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents cmdELVODEXOrderExportTemplateSummary As Infragistics.Win.Misc.UltraButton
     Friend WithEvents txtXLSTemplateLocationSummary As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents UltraLabel77 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents UltraLabel78 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents cmbHDOCOrderExportFileType As Infragistics.Win.UltraWinEditors.UltraComboEditor
-    Friend WithEvents lblHDOCUpdateLastExportNumber As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmbELVODEXOrderExportFileType As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents lblELVODEXUpdateLastExportNumber As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents UltraLabel90 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents tmTelmerioDOCOrdersExportTime As Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit
     Friend WithEvents UltraLabel91 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents cmdHDOCOrderExporFolder As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdELVODEXOrderExporFolder As Infragistics.Win.Misc.UltraButton
     Friend WithEvents txtXLSOrderExportFolder As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents UltraLabel206 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents cmdHDOCOrderExportTemplate As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdELVODEXOrderExportTemplate As Infragistics.Win.Misc.UltraButton
     Friend WithEvents txtXLSTemplateLocation As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents chkXLSOrderDetailExport As Infragistics.Win.UltraWinEditors.UltraCheckEditor
     Friend WithEvents UltraLabel92 As Infragistics.Win.Misc.UltraLabel

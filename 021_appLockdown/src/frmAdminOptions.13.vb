@@ -575,7 +575,7 @@ Partial Public Class frmAdminOptions
 
         LANDAVELInterface = New ClbItem
         LANDAVELInterface.DisplayText = "Pennington Zuercher"
-        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.PenningtonZuercher
+        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.EvtarixZuercher
         Interfaces.Add(LANDAVELInterface)
 
         LANDAVELInterface = New ClbItem

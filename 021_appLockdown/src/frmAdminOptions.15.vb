@@ -84,7 +84,7 @@ Partial Public Class frmAdminOptions
         pnlWise.Visible = False
         pnlWings.Visible = False
         pnlDRABEVOBulkOMSJMS.Visible = False
-        pnlPenningtonZuercherInterface.Visible = False
+        pnlEvtarixZuercherInterface.Visible = False
         pnlSolnotra.Visible = False
         ' The closing checkboxes are hidden on every click. DisplayClosingOptions shows them again
         ' only for interfaces outside the denied list, so this hide step must stay before that
@@ -252,9 +252,9 @@ Partial Public Class frmAdminOptions
                 Case TFFileIOBase.Interfaces.DRABEVOBulkOMSJMS
                     pnlDRABEVOBulkOMSJMS.Visible = True
                     pnlDRABEVOBulkOMSJMS.BringToFront()
-                Case TFFileIOBase.Interfaces.PenningtonZuercher
-                    pnlPenningtonZuercherInterface.Visible = True
-                    pnlPenningtonZuercherInterface.BringToFront()
+                Case TFFileIOBase.Interfaces.EvtarixZuercher
+                    pnlEvtarixZuercherInterface.Visible = True
+                    pnlEvtarixZuercherInterface.BringToFront()
                 Case TFFileIOBase.Interfaces.Solnotra
                     pnlSolnotra.Visible = True
                     pnlSolnotra.BringToFront()
@@ -425,7 +425,7 @@ Partial Public Class frmAdminOptions
 
 #Region "Pennington/Zuercher Bill Codes"
 
-    Private Sub lblPenningtonZuercherHousingPrivileges_Click(sender As Object, e As EventArgs) Handles lblPenningtonZuercherHousingPrivileges.Click
+    Private Sub lblEvtarixZuercherHousingPrivileges_Click(sender As Object, e As EventArgs) Handles lblEvtarixZuercherHousingPrivileges.Click
         Dim visibleForm As BillingCodeBox = New BillingCodeBox
         visibleForm.InterfaceMode = BillingCodeBox.InterfaceModeEnum.PenningtonZuercher
         visibleForm.ShowDialog(Me)

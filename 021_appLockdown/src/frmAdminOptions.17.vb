@@ -67,6 +67,18 @@ Partial Public Class frmAdminOptions
     End Sub
 #End Region
 
+#Region "Bond imports"
+    Private Sub cmdFenmenixBondImportFolder_Click(sender As System.Object, e As System.EventArgs) Handles cmdFenmenixBondImportFolder.Click
+        Dim Path As String = modGeneral.FolderBrowserDialogPath("Select the Folder.", GlobalSettings.StationConfig.SiteFolder)
+        If Path <> "" Then txtFenmenixBondImportFolder.Text = Path
+    End Sub
+
+    Private Sub cmdPeltaviaBondImportFolder_Click(sender As System.Object, e As System.EventArgs) Handles cmdPeltaviaBondImportFolder.Click
+        Dim Path As String = modGeneral.FolderBrowserDialogPath("Select the Folder.", GlobalSettings.StationConfig.SiteFolder)
+        If Path <> "" Then txtPeltaviaBondImportFolder.Text = Path
+    End Sub
+#End Region
+
 #Region "Inventory Adjustment Interface"
     Private Sub cmdInventoryAdjustInterfaceExportFolder_Click(sender As System.Object, e As System.EventArgs) Handles cmdInventoryAdjustInterfaceExportFolder.Click
         Dim Path As String = ""
@@ -123,7 +135,7 @@ Partial Public Class frmAdminOptions
 #End Region
 
 #Region "HDOC"
-    Private Sub lblHDOCUpdateLastExportNumber_Click(sender As System.Object, e As System.EventArgs) Handles lblHDOCUpdateLastExportNumber.Click
+    Private Sub lblELVODEXUpdateLastExportNumber_Click(sender As System.Object, e As System.EventArgs) Handles lblELVODEXUpdateLastExportNumber.Click
         Dim ExportNumber As Integer = GlobalSettings.UserOptions.TelmerioOrderExportNumber
         Dim InputNum As String = ""
         MessageBox.Show("Do not edit this value when the export could be running.", "Warning!", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -135,7 +147,7 @@ Partial Public Class frmAdminOptions
             MessageBox.Show("Export Number Not Saved!", "Warning!", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End If
     End Sub
-    Private Sub cmdHDOCOrderExporFolder_Click(sender As System.Object, e As System.EventArgs) Handles cmdHDOCOrderExporFolder.Click
+    Private Sub cmdELVODEXOrderExporFolder_Click(sender As System.Object, e As System.EventArgs) Handles cmdELVODEXOrderExporFolder.Click
         Try
             Dim Path As String = ""
             Path = modGeneral.FolderBrowserDialogPath("Select your Export folder.", GlobalSettings.StationConfig.SharedFolder)
@@ -146,13 +158,13 @@ Partial Public Class frmAdminOptions
 
         End Try
     End Sub
-    Private Sub cmdHDOCOrderExportTemplate_Click(sender As System.Object, e As System.EventArgs) Handles cmdHDOCOrderExportTemplate.Click
+    Private Sub cmdELVODEXOrderExportTemplate_Click(sender As System.Object, e As System.EventArgs) Handles cmdELVODEXOrderExportTemplate.Click
         Dim Path As String = modGeneral.OpenFileDialogPath("Select the file to import:", GlobalSettings.StationConfig.SharedFolder, False, "", "Excel Files (*.xls)|*.xls", "*.xls")
         If Path <> "" Then
             txtXLSTemplateLocation.Text = Path
         End If
     End Sub
-    Private Sub cmdHDOCOrderExportTemplateSummary_Click(sender As System.Object, e As System.EventArgs) Handles cmdHDOCOrderExportTemplateSummary.Click
+    Private Sub cmdELVODEXOrderExportTemplateSummary_Click(sender As System.Object, e As System.EventArgs) Handles cmdELVODEXOrderExportTemplateSummary.Click
         Dim Path As String = modGeneral.OpenFileDialogPath("Select the file to import:", GlobalSettings.StationConfig.SharedFolder, False, "", "Excel Files (*.xls)|*.xls", "*.xls")
         If Path <> "" Then
             txtXLSTemplateLocationSummary.Text = Path
@@ -333,7 +345,7 @@ Partial Public Class frmAdminOptions
 #End Region
 
 #Region "ILockdownOptions Interface"
-    Private Sub DeleteService(ServiceName As String, PathToExe As String)
+    Friend Shared Sub DeleteService(ServiceName As String, PathToExe As String)
         Dim start As New ProcessStartInfo()
         start.FileName = "net.exe"
         start.CreateNoWindow = True

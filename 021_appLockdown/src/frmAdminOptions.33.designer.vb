@@ -602,7 +602,7 @@ Partial Class frmAdminOptions
         CType(Me.txtFenmenixBondImportFolder, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.chkFenmenixBondImportEnabled, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.txtXLSTemplateLocationSummary, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.cmbHDOCOrderExportFileType, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.cmbELVODEXOrderExportFileType, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.txtXLSOrderExportFolder, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.txtXLSTemplateLocation, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.chkXLSOrderDetailExport, System.ComponentModel.ISupportInitialize).EndInit()

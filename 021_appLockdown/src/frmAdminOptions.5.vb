@@ -417,8 +417,8 @@ Partial Public Class frmAdminOptions
                     Case libLockdown.TFFileIOBase.Interfaces.Obvotro
                         Globals.GlobalSettings.UserOptions.ObvotroInterfaceEnabled = setItem
 
-                    Case libLockdown.TFFileIOBase.Interfaces.PenningtonZuercher
-                        Globals.GlobalSettings.UserOptions.PenningtonZuercherInterfaceEnabled = setItem
+                    Case libLockdown.TFFileIOBase.Interfaces.EvtarixZuercher
+                        Globals.GlobalSettings.UserOptions.EvtarixZuercherInterfaceEnabled = setItem
 
                     Case libLockdown.TFFileIOBase.Interfaces.DaproSyncInterface
                         Globals.GlobalSettings.UserOptions.DaproSyncInterfaceEnabled = setItem
@@ -854,7 +854,7 @@ Partial Public Class frmAdminOptions
             End If
 
             ' Read without a selection check, so this combo must have an item selected.
-            Globals.GlobalSettings.UserOptions.TelmerioOrderExportFileType = cmbHDOCOrderExportFileType.SelectedItem.DataValue
+            Globals.GlobalSettings.UserOptions.TelmerioOrderExportFileType = cmbELVODEXOrderExportFileType.SelectedItem.DataValue
 
             Globals.GlobalSettings.UserOptions.SMARTPodKioskIntegrationEnabled = chkSMARTPodKioskIntegrationEnabled.Checked
             Globals.GlobalSettings.UserOptions.SmartPodKioskIncludeDebt = chkSmartKioskEnableDebt.Checked
@@ -875,11 +875,11 @@ Partial Public Class frmAdminOptions
             Globals.GlobalSettings.UserOptions.BRISANEXCanteenUserName = txtBRISANEXCanteenUsername.Text
             Globals.GlobalSettings.UserOptions.BRISANEXCanteenPassword = txtBRISANEXCanteenPassword.Text
 
-            Globals.GlobalSettings.UserOptions.ScottBondingImportFolder = txtScottBondImportFolder.Text
-            Globals.GlobalSettings.UserOptions.ScottBondingInterfaceEnabled = chkScottBondImportEnabled.Checked
+            Globals.GlobalSettings.UserOptions.FenmenixBondingImportFolder = txtFenmenixBondImportFolder.Text
+            Globals.GlobalSettings.UserOptions.FenmenixBondingInterfaceEnabled = chkFenmenixBondImportEnabled.Checked
 
-            Globals.GlobalSettings.UserOptions.CraigheadImportFolder = txtCraigheadBondImportFolder.Text
-            Globals.GlobalSettings.UserOptions.CraigheadBondingInterfaceEnabled = chkCraigheadBondImportEnabled.Checked
+            Globals.GlobalSettings.UserOptions.PeltaviaImportFolder = txtPeltaviaBondImportFolder.Text
+            Globals.GlobalSettings.UserOptions.PeltaviaBondingInterfaceEnabled = chkPeltaviaBondImportEnabled.Checked
             Globals.GlobalSettings.UserOptions.BellanexBillImportEnabled = chkBellanexBillImportEnabled.Checked
 
             Globals.GlobalSettings.UserOptions.BellanexBillImportFolder = txtBellanexBillImportFolder.Text

@@ -22,7 +22,7 @@ Partial Class frmAdminOptions
     Friend WithEvents UltraLabel264 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents UltraLabel265 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents UltraLabel266 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents chkFENNEVELConvert As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents chkMDOCConvert As Infragistics.Win.UltraWinEditors.UltraCheckEditor
     Friend WithEvents UltraLabel238 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents cmdTelmateResidentExportPath As Infragistics.Win.Misc.UltraButton
     Friend WithEvents txtTelmateResidentExportPath As Infragistics.Win.UltraWinEditors.UltraTextEditor

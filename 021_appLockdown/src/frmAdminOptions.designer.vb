@@ -1,6 +1,8 @@
 Partial Class frmAdminOptions
     Inherits System.Windows.Forms.Form
 
+    Private components As System.ComponentModel.IContainer
+
     'Form overrides dispose to clean up the component list.
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing Then

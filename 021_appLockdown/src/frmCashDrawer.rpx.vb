@@ -17,235 +17,58 @@ Partial Public Class rptCashDrawer
     ''' caption always appear or disappear together.
     ''' </summary>
     Private _Shade As Boolean
-    Private _Transactions As TransactionList
-    Private _Transactions2 As TransactionList
-    Private _Transaction As Transaction
-    Private _TransactionEnumerator As TransactionList.TransactionsEnumerator
     Private _OrigTransaction As Transaction
-    Private _TransactionDetails As TransactionDetailList
     Private _TransactionDetail As TransactionDetail
-    Private _Residents As FinancialEntityList
     Private _Resident As FinancialEntity
-    Private _Users As UserList
-    Private _AccountChanges As clDatabase.AccountChanges
-    Private _KioskTransactions As KioskTransactionList
-    Private _TotalAmount As Long
-    Private _TotalCash As Long
-    Private _TotalChecks As Long
-    Private _TotalMoneyOrders As Long
-    Private _TotalOther As Long
     Private _SimpleTotal As Boolean
     Private _DisplayWriteAmount As Boolean
-    Private _DisplayAddNumbers As Boolean
 
-
-    Private _DisplayCashDetails As Boolean
-    Private _MoneyRecepts As Boolean
-    ''' <summary>
-    ''' Bill-denomination counters. Each suffix matches a lblTotalN label, for example _Total20 with
-    ''' lblTotal20, so a new denomination needs both a counter and a label pair.
-    ''' </summary>
-    Private _Total1 As Integer
-    Private _Total2 As Integer
-    Private _Total5 As Integer
-    Private _Total10 As Integer
-    Private _Total20 As Integer
-    Private _Total50 As Integer
-    Private _Total100 As Integer
-    Private _TotalCashDetail As Integer
-    Private _CashItems As Integer
-    Private _CheckItems As Integer
-    Private _MoneyOrderItems As Integer
-    Private _OtherItems As Integer
-
-    Private _CDTotalCash As Long
-    Private _CDTotalChecks As Long
-    Private _CDTotalMoneyOrders As Long
-    Private _CDTotalOther As Long
-    Private _CDTotalAmount As Long
-
-    ''' <summary>
-    ''' Coin-denomination counters use the same suffix pattern and pair with the lblTotalCoinN
-    ''' labels.
-    ''' </summary>
-    Private _Total1Coin As Integer
-    Private _Total5Coin As Integer
-    Private _Total10Coin As Integer
-    Private _Total25Coin As Integer
-    Private _Total50Coin As Integer
-    Private _Total100Coin As Integer
-    Private _TotalCoinDetail As Integer
-    Private _PettyCashDrawer As CashDrawer
-    Private _PettyCashStartDate As Date
     Private _SeperateTransactionCounts As Boolean
-    Private _MoneyCountID As Integer
-    Private _StartOldCounts As Boolean
-    Private _SeperateOldCounts As Boolean
 
     Private _CashDrawer As CashDrawer
-    Private _ReplaceHeaders As Boolean
-    Private _ShowIndividualDenominations As Boolean
-    ''' <summary>
-    ''' This public field backs DisplayCoinDetails. Assigning it directly changes only the flag, and
-    ''' every coin control keeps whatever visibility the property last gave it.
-    ''' </summary>
     Public _IsDOCMoneyReceipt As Boolean
-    Public _DisplayCoinDetails As Boolean
-    Private _HideCoinCashDetails As Boolean
-    Private _BookingManagerCashDrawerIds As List(Of Long)
-    Private _HeightWithBreakdown As Single
-    Private _HeightWithoutBreakdown As Single
     Private Const MAX_GROUP As Integer = 1
-    Private _iPageNumber As Long
-    Private _sTitle As String
 #Region " ActiveReports Designer generated code "
 
-#Region "ActiveReports Designer generated Report Sections"
-    Friend WithEvents txt2Bills As GrapeCity.ActiveReports.SectionReportModel.Label
-    Friend WithEvents lbl2Bills As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private WithEvents lblTotal2 As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private WithEvents lblTotal2Label As GrapeCity.ActiveReports.SectionReportModel.Label
-    Friend WithEvents txtInvoiceID As GrapeCity.ActiveReports.SectionReportModel.TextBox
-#End Region
-    Private _sSubTitle As String
-    Friend WithEvents ReportHeader As GrapeCity.ActiveReports.SectionReportModel.ReportHeader
-    Friend WithEvents PageHeader As GrapeCity.ActiveReports.SectionReportModel.PageHeader
-    Friend WithEvents GroupHeader1 As GrapeCity.ActiveReports.SectionReportModel.GroupHeader
-    Friend WithEvents Detail As GrapeCity.ActiveReports.SectionReportModel.Detail
-    Friend WithEvents GroupFooter1 As GrapeCity.ActiveReports.SectionReportModel.GroupFooter
-    Friend WithEvents PageFooter As GrapeCity.ActiveReports.SectionReportModel.PageFooter
-    Friend WithEvents ReportFooter As GrapeCity.ActiveReports.SectionReportModel.ReportFooter
-    Private Shape2 As GrapeCity.ActiveReports.SectionReportModel.Shape
-    Private Shape3 As GrapeCity.ActiveReports.SectionReportModel.Shape
-    Private Shape4 As GrapeCity.ActiveReports.SectionReportModel.Shape
-    Private Shape5 As GrapeCity.ActiveReports.SectionReportModel.Shape
-    Private Shape8 As GrapeCity.ActiveReports.SectionReportModel.Shape
-    Private Shape11 As GrapeCity.ActiveReports.SectionReportModel.Shape
-    Private Shape12 As GrapeCity.ActiveReports.SectionReportModel.Shape
-    Private Shape13 As GrapeCity.ActiveReports.SectionReportModel.Shape
-    Private Shape1 As GrapeCity.ActiveReports.SectionReportModel.Shape
-    Private lblTitle As GrapeCity.ActiveReports.SectionReportModel.Label
     Private lblSubTitle As GrapeCity.ActiveReports.SectionReportModel.TextBox
     Private lblPageDOCName As GrapeCity.ActiveReports.SectionReportModel.Label
     Private lblPageHeaderBackground As GrapeCity.ActiveReports.SectionReportModel.Shape
-    Private lblPageName As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblTitlePerPage As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblPageNumber As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblPageUser As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblPageType As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblPageReceipt As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblPageAmount As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblPageLine5 As GrapeCity.ActiveReports.SectionReportModel.Line
-    Private lblPageLine6 As GrapeCity.ActiveReports.SectionReportModel.Line
-    Private lblPageDOCNumber As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private Shape14 As GrapeCity.ActiveReports.SectionReportModel.Shape
-    Private lblNameHeader As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblDOCName As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblAddHDR As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblUserHeader As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private Label11 As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblReceiptHeader As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private Label9 As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private Line2 As GrapeCity.ActiveReports.SectionReportModel.Line
-    Private Line3 As GrapeCity.ActiveReports.SectionReportModel.Line
     Private lblDoc As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblGroupName As GrapeCity.ActiveReports.SectionReportModel.Label
     Private txtDOCName As GrapeCity.ActiveReports.SectionReportModel.Label
     Private lblName As GrapeCity.ActiveReports.SectionReportModel.Label
     Private lblReceipt As GrapeCity.ActiveReports.SectionReportModel.Label
     Private lblType As GrapeCity.ActiveReports.SectionReportModel.Label
     Private lblUserName As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private txtComment As GrapeCity.ActiveReports.SectionReportModel.TextBox
     Private lblDate As GrapeCity.ActiveReports.SectionReportModel.Label
     Private lblAdd As GrapeCity.ActiveReports.SectionReportModel.Label
     Private txtDOC As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblAmount As GrapeCity.ActiveReports.SectionReportModel.TextBox
     Private txt100Bills As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lbl100Bills As GrapeCity.ActiveReports.SectionReportModel.Label
     Private txt50Bills As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lbl50Bills As GrapeCity.ActiveReports.SectionReportModel.Label
     Private txt20Bills As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lbl20Bills As GrapeCity.ActiveReports.SectionReportModel.Label
     Private txt10Bills As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lbl10Bills As GrapeCity.ActiveReports.SectionReportModel.Label
     Private txt5Bills As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lbl5Bills As GrapeCity.ActiveReports.SectionReportModel.Label
     Private txt1Bills As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lbl1Bills As GrapeCity.ActiveReports.SectionReportModel.Label
     Private txt100Coin As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lbl100Coin As GrapeCity.ActiveReports.SectionReportModel.Label
     Private txt50Coin As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lbl50Coin As GrapeCity.ActiveReports.SectionReportModel.Label
     Private txt25Coin As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lbl25Coin As GrapeCity.ActiveReports.SectionReportModel.Label
     Private txt10Coin As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lbl10Coin As GrapeCity.ActiveReports.SectionReportModel.Label
     Private txt5Coin As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lbl5Coin As GrapeCity.ActiveReports.SectionReportModel.Label
     Private txt1Coin As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lbl1Coin As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblTotalCash As GrapeCity.ActiveReports.SectionReportModel.TextBox
     Private lblBeginningBalance As GrapeCity.ActiveReports.SectionReportModel.Label
     Private lblTotalAmountSimple As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblBeginningBalanceLabel As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblCheckItemsLabel As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblCashItems As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblTotalItemsLabel As GrapeCity.ActiveReports.SectionReportModel.Label
     Private lblTotalItems As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblOtherItems As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblOtherItemsLabel As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblMoneyOrderItems As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblMoneyOrderItemsLabel As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblCheckItems As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblCashItemsLabel As GrapeCity.ActiveReports.SectionReportModel.Label
     Private lblTotal100 As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblTotal100Label As GrapeCity.ActiveReports.SectionReportModel.Label
     Private lblTotal50 As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblTotal50Label As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblTotalCashDetail As GrapeCity.ActiveReports.SectionReportModel.Label
     Private lblTotal20 As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblTotal20Label As GrapeCity.ActiveReports.SectionReportModel.Label
     Private lblTotal10 As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblTotal10Label As GrapeCity.ActiveReports.SectionReportModel.Label
     Private lblTotal5 As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblTotal5Label As GrapeCity.ActiveReports.SectionReportModel.Label
     Private lblTotal1 As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblTotal1Label As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblSectionTotalLabel As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblTotalOtherLabel As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblTotalMOLabel As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblTotalChecksLabel As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblTotalCashLabel As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblCashDrawerTotalLabel As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private Line4 As GrapeCity.ActiveReports.SectionReportModel.Line
     Private lblTotalCoin100 As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblTotalCoin100Label As GrapeCity.ActiveReports.SectionReportModel.Label
     Private lblTotalCoin50 As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblTotalCoin50Label As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblTotalCoinDetail As GrapeCity.ActiveReports.SectionReportModel.Label
     Private lblTotalCoin25 As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblTotalCoin25Label As GrapeCity.ActiveReports.SectionReportModel.Label
     Private lblTotalCoin10 As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblTotalCoin10Label As GrapeCity.ActiveReports.SectionReportModel.Label
     Private lblTotalCoin5 As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblTotalCoin5Label As GrapeCity.ActiveReports.SectionReportModel.Label
     Private lblTotalCoin1 As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblTotalCoin1Label As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblManual As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblManualLabel As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblTotalChecks As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private lblTotalMoneyOrders As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private lblTotalOther As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private lblTotalAmount As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private lblCDTotalAmount As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private lblTotalCashDetailLabel As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblTotalCoinDetailLabel As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblSiteName As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private Line1 As GrapeCity.ActiveReports.SectionReportModel.Line
-    Private lblPage As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private txtPageCount As GrapeCity.ActiveReports.SectionReportModel.TextBox
-    Private lblPrintDate As GrapeCity.ActiveReports.SectionReportModel.Label
-    Private lblPrintedByUser As GrapeCity.ActiveReports.SectionReportModel.Label
 #End Region
 
     ''' <summary>

@@ -13,7 +13,7 @@ Partial Public Class frmINVPriceListEdit
     ''' PricelistChanges under the row's ProductID. When the product is auto-priced, it also
     ''' recalculates the dependent cells for the markup method selected in cmbMarkupMethod.
     ''' </summary>
-    Private Sub gridProducts_AfterCellUpdate(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinGrid.CellEventArgs)
+    Private Sub gridProducts_AfterCellUpdate(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinGrid.CellEventArgs) Handles gridProducts.AfterCellUpdate
 
         ' Starts empty for a product with no recorded edits. When the product already has an
         ' entry, the dictionary's own list is used and extended in place, since List is a

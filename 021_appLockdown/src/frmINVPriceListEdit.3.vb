@@ -11,7 +11,7 @@ Partial Public Class frmINVPriceListEdit
 
     Private PricelistChanges As Dictionary(Of Long, List(Of PricelistChange.Properties))
 
-    Private Sub cmdSaveMultiple_Click(sender As Object, e As EventArgs)
+    Private Sub cmdSaveMultiple_Click(sender As Object, e As EventArgs) Handles cmdSaveMultiple.Click
         If Me._WarnOnSave AndAlso MessageBox.Show("Historical reports may be inaccurate if tax rates, commission rate, or pricelist were changed during the reporting period. " &
                 "Are you sure you want to save the changes?", "Lockdown", MessageBoxButtons.YesNo) = DialogResult.No Then
             Exit Sub

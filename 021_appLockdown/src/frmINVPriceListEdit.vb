@@ -7,13 +7,14 @@ Partial Public Class frmINVPriceListEdit
     Inherits System.Windows.Forms.Form
 
     Private _InitializeRowInProgress As Boolean
+    Private _AutoMarkInProgress As Boolean
     Private _DisplayVolumeList As Hashtable
     Private _DisplayMassList As Hashtable
     Friend WithEvents ProductPrices As ProductPriceList
 
 #Region "gridProductPrices Controls"
 
-    Private Sub gridProducts_InitializeRow(sender As Object, e As InitializeRowEventArgs)
+    Private Sub gridProducts_InitializeRow(sender As Object, e As InitializeRowEventArgs) Handles gridProducts.InitializeRow
         'should only do the below ONE time. if it's called twice then the RowUpdate()
         'event on textbox will fire, and that's not explicitly causing a problem yet...
         'it does cause it to drop the texted typed after RowUpdate called w/o it's

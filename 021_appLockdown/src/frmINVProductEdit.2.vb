@@ -474,6 +474,258 @@ Partial Public Class frmINVProductEdit
 
     End Sub
 
+    Private _TaxAllPriceLists(3) As Boolean
+
+    Private Sub frmINVProductEdit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        SecurityDisplay()
+        DisplayInventoryLocations()
+        CheckKitStatus()
+        DisplayOnsiteOptions()
+    End Sub
+
+    ''' <summary>
+    ''' Lists the inventory locations; the combo is shown only when there is more than one.
+    ''' </summary>
+    Private Sub DisplayInventoryLocations()
+        Dim locations As New FinancialEntityList
+        locations.DBFind(True, FinancialEntityList.DBFindEnum.GetAllByGroup, FinancialEntity.EntityGroupEnum.Inventory)
+        cmbInventoryLocations.Items.Clear()
+        For Each loc As FinancialEntity In locations
+            cmbInventoryLocations.Items.Add(loc, loc.DisplayName)
+            If _Inventory IsNot Nothing AndAlso loc.EntityID = _Inventory.EntityID Then cmbInventoryLocations.SelectedIndex = cmbInventoryLocations.Items.Count - 1
+        Next
+        cmbInventoryLocations.Visible = locations.Count > 1
+        lblInventoryLocation.Visible = locations.Count > 1
+    End Sub
+
+    ''' <summary>
+    ''' The items sit at the positions of ProductUnits.ProductUnitTypes, so SalesUnit indexes them.
+    ''' </summary>
+    Private Sub InitializeSalesUnitCombo()
+        If cmbSalesUnit.Items.Count > 0 Then Exit Sub
+        For Each unit As ProductUnits.ProductUnitTypes In [Enum].GetValues(GetType(ProductUnits.ProductUnitTypes))
+            cmbSalesUnit.Items.Add(CInt(unit), ProductUnits.DisplayUnitType(unit))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A product with component items is a kit; one component makes it a bulk item (a case of pieces).
+    ''' </summary>
+    Private Sub CheckKitStatus()
+        If _Product Is Nothing Then Exit Sub
+        Dim parts As Integer = KitPartCount()
+        If parts = 1 Then
+            lblKitStatus.Text = "Bulk"
+            lblKitStatus.Visible = True
+        ElseIf parts > 1 Then
+            lblKitStatus.Text = "Kit (" & parts & " items)"
+            lblKitStatus.Visible = True
+        ElseIf _ParentKits.Count > 0 Then
+            lblKitStatus.Text = "Kit Item"
+            lblKitStatus.Visible = True
+        Else
+            lblKitStatus.Visible = False
+        End If
+    End Sub
+
+    Private Function KitPartCount() As Integer
+        Dim parts As Integer = 0
+        For Each part As KitProducts In _KitProducts
+            parts += 1
+        Next
+        Return parts
+    End Function
+
+    Private Sub ToggleActive(ByVal sender As Object, ByVal e As System.EventArgs) Handles picActive.Click, lblActive.Click, picInactive.Click, lblInactive.Click
+        _Product.IsActive = Not _Product.IsActive
+        DisplayActiveStatus()
+    End Sub
+
+    Private Sub chkOnsiteItem_CheckedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkOnsiteItem.CheckedValueChanged
+        DisplayOnsiteOptions()
+    End Sub
+
+    Private Sub chkTaxAllPricelists_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkTaxAllPricelists.CheckedChanged, chkTaxAllPriceLists2.CheckedChanged, chkTaxAllPriceLists3.CheckedChanged, chkTaxAllPriceLists4.CheckedChanged
+        _TaxAllPriceLists(0) = chkTaxAllPricelists.Checked
+        _TaxAllPriceLists(1) = chkTaxAllPriceLists2.Checked
+        _TaxAllPriceLists(2) = chkTaxAllPriceLists3.Checked
+        _TaxAllPriceLists(3) = chkTaxAllPriceLists4.Checked
+    End Sub
+
+    Private Sub cmbInventoryLocations_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbInventoryLocations.SelectionChanged
+        If cmbInventoryLocations.SelectedItem Is Nothing Then Exit Sub
+        Dim loc As FinancialEntity = cmbInventoryLocations.SelectedItem.DataValue
+        If _Inventory Is Nothing OrElse loc.EntityID <> _Inventory.EntityID Then Inventory = loc
+    End Sub
+
+    Private Sub nmCode_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles nmCode.Leave
+        If Not _Product.IsNew OrElse nmCode.Value <= 0 Then Exit Sub
+        If OrderCodeInUse(nmCode.Value) Then
+            MsgBox("Order code " & nmCode.Value & " is already used by another product.", MsgBoxStyle.Exclamation)
+            nmCode.Focus()
+        End If
+    End Sub
+
+    Private Function OrderCodeInUse(ByVal Code As Integer) As Boolean
+        Dim same As New ProductList
+        same.DBFind(ProductList.DBFindEnum.ByOrderCode, Code)
+        For Each other As Product In same
+            If other.ProductID <> _Product.ProductID Then Return True
+        Next
+        Return False
+    End Function
+
+    Private Sub txtShortDescription_AfterEnterEditMode(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtShortDescription.AfterEnterEditMode
+        txtShortDescription.SelectAll()
+    End Sub
+
+    Private Sub lnkEditLongDescription_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lnkEditLongDescription.Click
+        frmINVProductDescripEdit = New frmINVProductDescripEdit
+        frmINVProductDescripEdit.Product = _Product
+        frmINVProductDescripEdit.ShowDialog()
+    End Sub
+
+    Private Sub frmINVProductDescripEdit_DescriptionSaved(ByVal Description As String) Handles frmINVProductDescripEdit.DescriptionSaved
+        _Product.LongDescription = Description
+    End Sub
+
+    Private Sub cmdUPC_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdUPC.Click
+        Dim Screen As New frmINVProductUPC
+        Screen.ProductUPCs = _UPCs
+        Screen.Start()
+        Screen.ShowDialog()
+        _UPCs = Screen.ProductUPCs
+    End Sub
+
+    Private Sub cmdKitItems_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdKitItems.Click
+        Dim Screen As New frmINVKitProducts
+        Screen.ProductID = _Product.ProductID
+        Screen.KitProducts = _KitProducts
+        Screen.Start()
+        Screen.ShowDialog()
+        _KitProducts = Screen.KitProducts
+        _Product.IsKit = KitPartCount() > 0
+        CheckKitStatus()
+    End Sub
+
+    ''' <summary>
+    ''' Prices of an onsite item are kept on the onsite customer's price list.
+    ''' </summary>
+    Private Sub cmdOnsitePricing_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdOnsitePricing.Click
+        Dim OnsiteCust As FinancialEntity = GlobalSettings.OnsiteCustomer
+        Dim OnsitePriceList As PriceList = Nothing
+        If OnsiteCust IsNot Nothing Then OnsitePriceList = OnsiteCust.GetPricelist()
+        If OnsitePriceList Is Nothing Then
+            MsgBox("No onsite customer price list is set up.", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+        Dim Screen As New frmINVPriceListEdit
+        Screen.PriceList = OnsitePriceList
+        Screen.ShowDialog()
+    End Sub
+
+    ''' <summary>
+    ''' Sets the out-of-stock flag of this product on every price list.
+    ''' </summary>
+    Private Sub lblMassStock_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblMassStock.Click
+        If _Product.IsNew Then Exit Sub
+        Dim answer As MsgBoxResult = MsgBox("Mark " & _Product.ShortDescription & " out of stock on all price lists?" & vbCrLf & "(No marks it in stock.)", MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question, "Set Stock Status")
+        If answer = MsgBoxResult.Cancel Then Exit Sub
+        Dim prices As New ProductPriceList
+        prices.DBFind(ProductPriceList.DBFindEnum.ByProductID, _Product.ProductID)
+        For Each price As ProductPrice In prices
+            price.OutOfStock = (answer = MsgBoxResult.Yes)
+        Next
+        prices.DBUpdate()
+    End Sub
+
+    Private Sub cmdSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdSave.Click
+        If txtShortDescription.Text.Trim.Length = 0 Then
+            MsgBox("Enter a description.", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+        If _Product.IsNew Then
+            If nmCode.Value <= 0 OrElse OrderCodeInUse(nmCode.Value) Then
+                MsgBox("Enter an order code that no other product uses.", MsgBoxStyle.Exclamation)
+                Exit Sub
+            End If
+            _Product.OrderCode = nmCode.Value
+        End If
+
+        _Product.ShortDescription = txtShortDescription.Text.Trim
+        _Product.ShortDescriptionSpanish = txtShortDescSpanish.Text.Trim
+        _Product.TinyDescription = txtTinyDescription.Text.Trim
+        _Product.PhoneticDescription = txtPhoneticDesc.Text.Trim
+        _Product.OnsiteAltExportCodeEnabled = chkAltExportCodeEnabled.Checked
+        _Product.OnSiteAltExportCode = nmAltExportCode.Value
+        If cmbSalesUnit.SelectedIndex >= 0 Then _Product.SalesUnit = cmbSalesUnit.SelectedIndex
+        If cmbGroup.SelectedItem IsNot Nothing Then _Product.GroupID = CType(cmbGroup.SelectedItem.DataValue, ProductGroup).GroupID
+
+        Dim WasNew As Boolean = _Product.IsNew
+        If WasNew Then _Product.DBNew() Else _Product.DBUpdate()
+
+        If _InvProduct IsNot Nothing Then
+            _InvProduct.ProductID = _Product.ProductID
+            _InvProduct.InventoryID = _Inventory.EntityID
+            _InvProduct.QtyOutofStock = nmQtyOutofStock.Value
+            _InvProduct.QtyReorder = nmQtyReorder.Value
+            _InvProduct.IsQtyTracked = chkQtyTracked.Checked
+            _InvProduct.StockLocation = nmStockLocation.Value
+            _InvProduct.BinLocation1 = txtBinLocation1.Text
+            _InvProduct.BinLocation2 = txtBinLocation2.Text
+            _InvProduct.BinLocation3 = txtBinLocation3.Text
+            _InvProduct.BinLocation4 = txtBinLocation4.Text
+            _InvProduct.IsOnsiteItem = chkOnsiteItem.Checked
+            _InvProduct.Vendor1ID = SelectedVendorID(cmbVendor1)
+            _InvProduct.Vendor2ID = SelectedVendorID(cmbVendor2)
+            _InvProduct.Vendor3ID = SelectedVendorID(cmbVendor3)
+            _InvProduct.Vendor4ID = SelectedVendorID(cmbVendor4)
+            _InvProduct.Vendor5ID = SelectedVendorID(cmbVendor5)
+            If cmbPropertyGroup.SelectedItem IsNot Nothing Then _InvProduct.PropertyGroupID = cmbPropertyGroup.SelectedItem.DataValue
+            If cmbCommissaryFundOverride.SelectedItem IsNot Nothing Then _InvProduct.OnsiteCommissaryFundID = cmbCommissaryFundOverride.SelectedItem.DataValue
+            If _InvProduct.IsNew Then _InvProduct.DBNew() Else _InvProduct.DBUpdate()
+        End If
+
+        For Each upc As ProductUPC In _UPCs
+            upc.ProductID = _Product.ProductID
+        Next
+        _UPCs.DBUpdate()
+        For Each part As KitProducts In _KitProducts
+            part.KitProductID = _Product.ProductID
+        Next
+        _KitProducts.DBUpdate()
+
+        ' A new product gets a price row on every price list, taxed as the "all price lists" boxes say.
+        If WasNew Then
+            Dim lists As New PriceListList
+            lists.DBFind(PriceListList.DBFindEnum.All, 0)
+            Dim prices As New ProductPriceList
+            For Each list As PriceList In lists
+                Dim price As ProductPrice = prices.NewProductPrice
+                price.PriceListID = list.PriceListID
+                price.ProductID = _Product.ProductID
+                price.IsActive = False
+                price.IsTaxable = _TaxAllPriceLists(0)
+                price.IsTaxable2 = _TaxAllPriceLists(1)
+                price.IsTaxable3 = _TaxAllPriceLists(2)
+                price.IsTaxable4 = _TaxAllPriceLists(3)
+            Next
+            prices.DBUpdate()
+        End If
+
+        If _MultipleEntry Then
+            NewMultipleEntryPrep()
+        Else
+            Me.DialogResult = DialogResult.OK
+            Me.Close()
+        End If
+    End Sub
+
+    Private Function SelectedVendorID(ByVal Combo As Infragistics.Win.UltraWinEditors.UltraComboEditor) As Integer
+        If Combo.SelectedItem Is Nothing OrElse Combo.SelectedItem.DataValue Is Nothing Then Return 0
+        Return CType(Combo.SelectedItem.DataValue, FinancialEntity).EntityID
+    End Function
+
     Private Sub CmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdClose.Click
         Me.Close()
     End Sub

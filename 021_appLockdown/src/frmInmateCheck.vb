@@ -281,7 +281,7 @@ Partial Public Class frmInmateCheck
 
     Protected Overrides Function ShowFix() As Boolean
         Dim TF As New TFGlobals()
-        TF.MainForm.ShowFixScreen(libLockdown.Transaction.TransactionType.ttCheckDisbursement)
+        TF.MainForm.ShowFixScreen(libLockdown.Transaction.TransactionType.Check)
     End Function
 
     Private Sub frmInmateCheck_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -109,7 +109,7 @@ Partial Module modReports
         ShowReport(destination, d, "", 1)
     End Sub
 
-    Sub RunAllDebtReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Entity As FinancialEntity, ByVal dtStart As Date, ByVal dtEnd As Date, ByVal SaleEntityID As Integer)
+    Sub RunAllDebtReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Entity As FinancialEntity, ByVal dtStart As Date, ByVal dtEnd As Date, Optional ByVal SaleEntityID As Integer = 0)
         Dim transactions As TransactionList = New TransactionList
         transactions.DBFind(TransactionList.DBFindEnum.DebtsForResident, Entity.EntityID, 0L, dtStart, dtEnd)
         ' Keeps only non-voided type 4000 rows where this entity is the primary entity.

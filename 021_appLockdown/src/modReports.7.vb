@@ -17,6 +17,8 @@ Partial Module modReports
         ByProductGroup
         ByBinLocation
         BinLocationsOnly
+        ''' <summary>The product order, which is the code order.</summary>
+        Product = ByCode
     End Enum
 
     Public Enum InvoiceRunModeEnum
@@ -41,6 +43,8 @@ Partial Module modReports
         AllActiveKitProducts = 7
         AllInactiveKitProducts = 8
         AllKitProducts = 9
+        ''' <summary>Products with stock on hand.</summary>
+        OnHand = 10
     End Enum
 
     Public Enum BankAnalysisTypes

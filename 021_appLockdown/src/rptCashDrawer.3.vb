@@ -39,7 +39,6 @@ Partial Public Class rptCashDrawer
 
     Dim _PettyCashDrawer As libLockdown.CashDrawer
 
-    Public Property CashDrawer As libLockdown.CashDrawer
     Dim _HideCoinCashDetails As Boolean
 
     ''' <summary>

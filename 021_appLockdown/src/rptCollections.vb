@@ -997,7 +997,7 @@ Public Class rptCollections
 
         ' An empty, non-null Restrictions list still prints the prefix with no names after it.
         If Not _Restrictions Is Nothing Then
-            If _RestrictionOperator = clDatabase.SearchParameterGroup.LogicalOperationEnum.AndConjunction Then
+            If _RestrictionOperator = clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation Then
                 lblSelectedGroups.Text = "Residents in ALL selected Groups: "
             Else
                 lblSelectedGroups.Text = "Residents in ANY of the selected Groups: "

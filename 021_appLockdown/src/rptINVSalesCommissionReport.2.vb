@@ -13,9 +13,6 @@ Partial Public Class rptINVSalesCommissionReport
     Private WithEvents sumWebTaxCollected As GrapeCity.ActiveReports.SectionReportModel.Label
     Private WithEvents sumFacilityTaxCollected As GrapeCity.ActiveReports.SectionReportModel.Label
 
-    Public Property StartDate As Date
-    Public Property EndDate As Date
-
     Public Property Customers As libLockdown.FinancialEntityList
         Get
             Return _Customers
@@ -38,8 +35,6 @@ Partial Public Class rptINVSalesCommissionReport
             _ProductEnumerator = _Products.GetLockedEnumerator
         End Set
     End Property
-
-    Public Property AllCustomers As Boolean
 
     Public Property IsProductsReport As Boolean
         Get

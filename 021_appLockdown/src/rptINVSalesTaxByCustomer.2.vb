@@ -30,19 +30,6 @@ Partial Public Class rptINVSalesTaxByCustomer
     Private _CollectTaxInfoList As New List(Of TaxInfo)
 
     ''' <summary>
-    ''' One bucket of sales for a customer under one combination of the four taxes. At most one
-    ''' bucket exists per customer and flag combination.
-    ''' </summary>
-    Public Class TaxInfo
-        Public CustomerID As Integer
-        Public tax1 As Boolean
-        Public tax2 As Boolean
-        Public tax3 As Boolean
-        Public tax4 As Boolean
-        Public Sales As Long
-    End Class
-
-    ''' <summary>
     ''' Adds sales to the one bucket matching this customer and all four taxable flags, creating it
     ''' if none matches. Combinations are kept apart because the tax later removed depends on the
     ''' exact set of taxes charged together.
@@ -193,6 +180,7 @@ Partial Public Class rptINVSalesTaxByCustomer
 
 #Region " Public Properties "
     Private _sTitle As String = ""
+    Private _SubTitle As String = ""
     Public Property Title() As String
         Get
             Return _sTitle
@@ -267,7 +255,7 @@ Partial Public Class rptINVSalesTaxByCustomer
     Friend WithEvents Shape12 As GrapeCity.ActiveReports.SectionReportModel.Shape = Nothing
     Friend WithEvents Shape13 As GrapeCity.ActiveReports.SectionReportModel.Shape = Nothing
     Friend WithEvents Shape1 As GrapeCity.ActiveReports.SectionReportModel.Shape = Nothing
-    Friend WithEvents lblSubTitle As GrapeCity.ActiveReports.SectionReportModel.Label = Nothing
+    Friend WithEvents lblSubTitle As GrapeCity.ActiveReports.SectionReportModel.TextBox = Nothing
     Friend WithEvents Label8 As GrapeCity.ActiveReports.SectionReportModel.Label = Nothing
     Friend WithEvents lblTitlePerPage As GrapeCity.ActiveReports.SectionReportModel.Label = Nothing
     Friend WithEvents Label11 As GrapeCity.ActiveReports.SectionReportModel.Label = Nothing

@@ -3,6 +3,10 @@ Imports System.Data.SqlClient
 Partial Public Class rptINVSalesTaxByCustomer
 	Inherits GrapeCity.ActiveReports.SectionReport
 
+	''' <summary>
+	''' One bucket of sales for a customer under one combination of the four taxes. At most one
+	''' bucket exists per customer and flag combination.
+	''' </summary>
 	Private Class TaxInfo
 		Public CustomerID As Integer
 		Public Sales As Long

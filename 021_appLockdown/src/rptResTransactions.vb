@@ -750,7 +750,7 @@ Public Class rptResTransactions
             txtResLocation.Text = _Resident.Location1 & " " & _Resident.Location2 & " " & _Resident.Location3 & " " & _Resident.Location4
             Dim strBalance As New Text.StringBuilder
             Dim strAcct As New Text.StringBuilder
-            Call BuildAccountBalanceList(_Resident, strAcct, strBalance, _BankAccounts)
+            Call ReportFunctions.BuildAccountBalanceList(_Resident, strAcct, strBalance, _BankAccounts)
             txtAcct.Text = strAcct.ToString
             txtBalance.Text = strBalance.ToString
             ' Any failure to load the photo is swallowed, and the header prints without a picture.

@@ -915,7 +915,7 @@ Public Class rptTransReceipt
 
             ' Uses the last transaction date and ID recorded by Detail_Format, so the footer must
             ' be formatted after the detail rows.
-            BuildReceiptAccountBalanceList(_Resident, _MainTransaction, _AccountChanges, _LastTransDate, _LastTransID, _WindowReceipt, 0, AccountStatement, BalanceStatement)
+            ReportFunctions.BuildReceiptAccountBalanceList(_Resident, _MainTransaction, _AccountChanges, _LastTransDate, _LastTransID, _WindowReceipt, 0, AccountStatement, BalanceStatement)
 
             txtAcct.Text = AccountStatement.ToString
             txtBalance.Text = BalanceStatement.ToString

@@ -248,6 +248,14 @@ Partial Public Class rptTrialBalanceBasic
         Fields.Add("EntityID")
     End Sub
 
+    ''' <summary>The account header names the account; it stays hidden while sub accounts are off.</summary>
+    Private Sub ghAccount_Format(sender As Object, e As EventArgs)
+        If _Account Is Nothing Then Return
+        lblAccountNumber.Text = _Account.AccountNumber
+        lblAccountName.Text = _Accounts.GetAccountTypeGroupName(_Account.AccountNumber)
+        If Not _bShowSubAccounts Then ghAccount.Visible = False
+    End Sub
+
     Private Sub ghType_Format(sender As Object, e As EventArgs) Handles ghType.Format
         If _Account IsNot Nothing Then
             Me.lblTypeName.Text = _Account.Type.ToString

@@ -4,6 +4,32 @@ Imports Infragistics.Win.UltraWinGrid
 Partial Public Class ucCheckRegister
     Inherits System.Windows.Forms.UserControl
 
+    Public Enum DisplayRegTypeEnum
+        Checks = 0
+        Deposits
+        Reconciles
+        ACHs
+        Unprinted_Checks
+    End Enum
+    Public Enum DisplayClrEnum
+        All = 0
+        Cleared
+        Unreconciled
+        ClearedOnReconcile
+        UnreconciledOrClearedOnReconcile
+    End Enum
+    Public Enum DisplayUserEnum
+        AllUsers = 1
+        CurrentUser = 0
+    End Enum
+    Public Enum DisplayPeriodEnum
+        Today = 0
+        CurrentMonth
+        Last3Months
+        Last12Months
+        Forever
+    End Enum
+
     Private WithEvents _ReconcileScreen As ucCheckReconcile
     Private _ReconcileMode As Boolean = False
     Private _ACHs As TransactionList = New TransactionList()

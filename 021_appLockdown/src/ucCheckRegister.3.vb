@@ -535,4 +535,127 @@ Partial Public Class ucCheckRegister
         DisplayVoidUnvoid()
     End Sub
 
+    Private Sub gridChecks2_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles gridChecks2.DoubleClick
+        ' A double click on a header or scroll bar only sorts or scrolls.
+        If Not ChecksGridDoubleClickFlag Then CheckClick()
+    End Sub
+
+    Private Sub gridChecks2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles gridChecks2.KeyPress
+        If e.KeyChar = " "c Or e.KeyChar = ChrW(Keys.Enter) Then
+            e.Handled = True
+            CheckClick()
+        End If
+    End Sub
+
+    Private Sub gridDeposits_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles gridDeposits.DoubleClick
+        If Not DepositsGridDoubleClickFlag Then DepositClick()
+    End Sub
+
+    Private Sub gridDeposits_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles gridDeposits.KeyPress
+        If e.KeyChar = " "c Or e.KeyChar = ChrW(Keys.Enter) Then
+            e.Handled = True
+            DepositClick()
+        End If
+    End Sub
+
+    Private Sub gridACHs_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles gridACHs.DoubleClick
+        If Not ChecksGridDoubleClickFlag Then ACHClick()
+    End Sub
+
+    Private Sub gridACHs_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles gridACHs.KeyPress
+        If e.KeyChar = " "c Or e.KeyChar = ChrW(Keys.Enter) Then
+            e.Handled = True
+            ACHClick()
+        End If
+    End Sub
+
+    Private Sub cmbBankAccount_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbBankAccount.SelectionChangeCommitted
+        LoadTransactions()
+    End Sub
+
+    ''' <summary>
+    ''' The reconcile screen hands over the statement it saved; the register then clears items
+    ''' against it.
+    ''' </summary>
+    Private Sub _ReconcileScreen_StartReconcile(ByVal Reconcile As Reconcile) Handles _ReconcileScreen.StartReconcile
+        ReconcileMode(Reconcile)
+    End Sub
+
+    Private Sub cmdFindCheck_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFindCheck.Click
+        Dim strNumber As String = InputBox("Check number to find:", "Find Check").Trim
+        If strNumber.Length = 0 Then Exit Sub
+        If Not IsNumeric(strNumber) Then
+            MsgBox("Please enter a check number.", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+        For Each row As UltraGridRow In gridChecks2.Rows
+            If CLng(row.Cells("CheckNumber").Value) = CLng(strNumber) Then
+                gridChecks2.Selected.Rows.Clear()
+                row.Selected = True
+                gridChecks2.ActiveRow = row
+                DisplayVoidUnvoid()
+                Exit Sub
+            End If
+        Next
+        MsgBox("Check #" & strNumber & " is not in the current view.", MsgBoxStyle.Exclamation, "Check Not Found")
+    End Sub
+
+    ''' <summary>
+    ''' Marks every uncleared, unvoided check of a number range cleared on the open statement.
+    ''' </summary>
+    Private Sub cmdReconcileRange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdReconcileRange.Click
+        If Not _ReconcileMode Then Exit Sub
+        Dim strFirst As String = InputBox("First check number of the range:", "Reconcile Range").Trim
+        If Not IsNumeric(strFirst) Then Exit Sub
+        Dim strLast As String = InputBox("Last check number of the range:", "Reconcile Range", strFirst).Trim
+        If Not IsNumeric(strLast) Then Exit Sub
+        If CLng(strLast) < CLng(strFirst) Then
+            MsgBox("The last check number must not be lower than the first.", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+        For Each row As UltraGridRow In gridChecks2.Rows
+            Dim lngNumber As Long = CLng(row.Cells("CheckNumber").Value)
+            If lngNumber >= CLng(strFirst) AndAlso lngNumber <= CLng(strLast) AndAlso row.Cells("IsVoided").Value = False AndAlso row.Cells("IsCleared").Value = False Then
+                row.Cells("IsCleared").Value = True
+                row.Cells("ReconcileID").Value = _Reconcile.ReconcileID.ToString
+                row.Cells("ClrAmount").Value = row.Cells("WriteAmount").Value
+                row.Cells("DateCleared").Value = _Reconcile.StatementDate
+            End If
+        Next
+        DisplayReconcileAmount(True)
+    End Sub
+
+    Private Sub cmdRenumber_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRenumber.Click
+        If gridChecks2.Selected.Rows.Count < 1 Then
+            MsgBox("Please select a check first.", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+        Dim row As UltraGridRow = gridChecks2.Selected.Rows(0)
+        Dim strNumber As String = InputBox("New number for check #" & row.Cells("CheckNumber").Value & ":", "Renumber Check").Trim
+        If strNumber.Length = 0 Then Exit Sub
+        If Not IsNumeric(strNumber) OrElse CLng(strNumber) < 1 Then
+            MsgBox("Please enter a check number.", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+        Dim tran As Transaction = Checks.Find(CLng(row.Cells("TransactionID").Value))
+        If tran Is Nothing Then Exit Sub
+        ' The transaction wraps the grid's own row, so the grid shows the new number at once.
+        tran.CheckNumber = CLng(strNumber)
+        tran.DBUpdate()
+        gridChecks2.Refresh()
+    End Sub
+
+    Private Sub cmdSplitDeposit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSplitDeposit.Click
+        If gridDeposits.Selected.Rows.Count < 1 Then
+            MsgBox("Please select a deposit first.", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+        Dim tran As Transaction = Deposits.Find(CLng(gridDeposits.Selected.Rows(0).Cells("TransactionID").Value))
+        If tran Is Nothing Then Exit Sub
+        Dim frm As New frmBankDepositSplit
+        frm.OrigBankDeposit = tran
+        frm.ShowDialog()
+        LoadTransactions(_ReconcileMode)
+    End Sub
+
 End Class

@@ -47,7 +47,7 @@ Partial Public Class ucFundPrinting
         _SelectFundWarningShown = False
         CommentColumnReportsToggled = False
         GroupReportsToggled = False
-        _GroupOperation = clDatabase.SearchParameterGroup.LogicalOperationEnum.opAnd
+        _GroupOperation = clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation
 
         ' This call is required by the Windows Form Designer.
         InitializeComponent()

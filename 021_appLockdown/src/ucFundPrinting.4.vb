@@ -68,12 +68,12 @@ Partial Public Class ucFundPrinting
 
     Private Sub lblGroupOperation_Click(sender As System.Object, e As System.EventArgs) Handles lblGroupOperation.Click
         ' Each click switches between the two group operations.
-        If _GroupOperation = clDatabase.SearchParameterGroup.LogicalOperationEnum.AnyGroup Then
+        If _GroupOperation = clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation Then
             lblGroupOperation.Text = "Any Group"
-            _GroupOperation = clDatabase.SearchParameterGroup.LogicalOperationEnum.AllGroups
+            _GroupOperation = clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation
         Else
             lblGroupOperation.Text = "All Groups"
-            _GroupOperation = clDatabase.SearchParameterGroup.LogicalOperationEnum.AnyGroup
+            _GroupOperation = clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation
         End If
     End Sub
 
@@ -179,6 +179,28 @@ Partial Public Class ucFundPrinting
             End If
         End If
 
+    End Sub
+
+    Private Sub UcAccountFind1_AccountSelected(ByVal Entity As libLockdown.FinancialEntity, ByVal Committed As Boolean) Handles UcAccountFind1.AccountSelected
+        _Fund = Entity
+    End Sub
+
+    Private Sub cmdView_Click(sender As Object, e As EventArgs) Handles cmdView.Click
+        RunReports(modPrinting.ViewPrintEnum.View)
+    End Sub
+
+    Private Sub cmdPrint_Click(sender As Object, e As EventArgs) Handles cmdPrint.Click
+        RunReports(modPrinting.ViewPrintEnum.Print)
+    End Sub
+
+    Private Sub cmdHelp_Click(sender As Object, e As EventArgs) Handles cmdHelp.Click
+        Dim frmHelp As New frmHelpDisplay
+        frmHelp.ShowHelpFile(frmHelpDisplay.HelpFileEnum.ResidentReports)
+        frmHelp.Show()
+    End Sub
+
+    Private Sub CmdClose_Click(sender As Object, e As EventArgs) Handles CmdClose.Click
+        CType(Me.ParentForm, Form1).DisplayStack.CloseScreen(Me, False)
     End Sub
 
 End Class

@@ -455,7 +455,7 @@ Public Class ucINVInvoicePrinting
         If sz.Length > 0 Then
             ' Non-numeric codes are ignored without a message.
             If IsNumeric(sz) Then
-                modReports.RunINVCustomerResDetailsReport(modPrinting.ViewPrintEnum.View, oINV.TransactionID, Nothing, oFE, Now(), Now(), sz, modReports.CreditView.Include, modReports.CollectView.Include, modReports.IndigentView.Include, modReports.VendingView.Include)
+                modReports.RunINVCustomerResDetailsReport(modPrinting.ViewPrintEnum.View, oINV.TransactionID, Nothing, oFE, Now(), Now(), sz, modReports.CreditView.ShowAll, modReports.CollectView.Include, modReports.IndigentView.Include, modReports.VendingView.Include)
             End If
         End If
 

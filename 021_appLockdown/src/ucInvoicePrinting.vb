@@ -274,10 +274,10 @@ Public Class ucInvoicePrinting
 
             If Not objInvoice Is Nothing Then
                 modReports.RunCustomerResHousingReportSubtotals(Destination, CInt(objInvoice.InvoiceID), Nothing, objFundResidents, Now(), Now(),
-                  modReports.CreditView.CreditViewNoCreditsOrReversals, lblLocations.Text)
+                  modReports.CreditView.ShowNonCredits, lblLocations.Text)
             Else
                 modReports.RunCustomerResHousingReportSubtotals(Destination, 0, Nothing, objFundResidents, dtStartDate.Value, MaxDayDate(dtEndDate.Value),
-                  modReports.CreditView.CreditViewNoCreditsOrReversals, lblLocations.Text, objInvoices)
+                  modReports.CreditView.ShowNonCredits, lblLocations.Text, objInvoices)
             End If
             ' When printing, this report is followed by a 2 s pause before the next one
             ' starts. Viewing has no pause.

@@ -41,7 +41,7 @@ Partial Public Class ucResBalancePrinting
     Dim NameFilter As String = "LastName ASC, FirstName ASC"
     Dim HousingFilter As String = "Location1 ASC, Location2 ASC, Location3 ASC, Location4 ASC, LastName ASC, FirstName ASC"
 
-    Dim _GroupOperation As clDatabase.SearchParameterGroup.LogicalOperationEnum = clDatabase.SearchParameterGroup.LogicalOperationEnum.LogicalAnd
+    Dim _GroupOperation As clDatabase.SearchParameterGroup.LogicalOperationEnum = clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation
 
     Dim _DebtLetterMode As FinancialEntity.DebtLetterTypes = FinancialEntity.DebtLetterTypes.Collection
     Dim _ResidentIDMode As FinancialEntity.ResidentIDTypes = FinancialEntity.ResidentIDTypes.ResidentID

@@ -8,7 +8,7 @@ Partial Public Class ucResidentOrders
 
     Public Delegate Sub MaximumChangedEventHandler(ByVal Max As Long)
     Public Delegate Sub ProgressUpdateEventHandler(ByVal Value As Long)
-    Private Delegate Sub ScannedSheetUpdateEventHandler(ByVal SheetName As String, ByVal SheetNumber As Long)
+    Public Delegate Sub ScannedSheetUpdateEventHandler(ByVal SheetName As String, ByVal SheetNumber As Long)
 
     Private Sub cmdScan_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdScan.Click
         ' The block is checked before ScanStartup, so nothing is started while ordering is

@@ -10,7 +10,6 @@ Partial Public Class ucRestriction
     Inherits System.Windows.Forms.UserControl
 
 #Region "Class Private Variables"
-    Private Property Restriction As Restriction
 #End Region
 
 #Region "Form/Sheet Level Event Handlers"

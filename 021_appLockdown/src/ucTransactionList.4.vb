@@ -265,9 +265,9 @@ Partial Public Class ucTransactionList
                 ok = True
                 ' A debit card release can be voided only while the card still holds exactly the
                 ' amount released.
-                If Item(tr).BillType = Transaction.BillTypeEnum.MoneyDisbursementPayment AndAlso Item(tr).Type = Transaction.TypeEnum.DebitCard Then
+                If SelectedTransaction(tr).BillType = Transaction.BillTypeEnum.MoneyDisbursementPayment AndAlso SelectedTransaction(tr).Type = Transaction.TypeEnum.DebitCard Then
                     Dim DRs As New DebitReleaseList
-                    DRs.DBFind(True, DebitReleaseList.DBFindEnum.TransactionID, Item(tr).TransactionID)
+                    DRs.DBFind(True, DebitReleaseList.DBFindEnum.TransactionID, SelectedTransaction(tr).TransactionID)
                     If DRs.Count > 0 Then
                         Dim BalEnt As New FinancialEntityList
                         Dim Bal As Long = 0
@@ -293,7 +293,7 @@ Partial Public Class ucTransactionList
 
                             ' Bal and WriteAmount are compared as whole values. A card loaded with
                             ' 5000 that now holds 4999 fails the check.
-                            If Bal <> Item(tr).WriteAmount AndAlso Globals.GlobalSettings.UserOptions.DebitDemoMode = False Then
+                            If Bal <> SelectedTransaction(tr).WriteAmount AndAlso Globals.GlobalSettings.UserOptions.DebitDemoMode = False Then
 
                                 MsgBox("This transaction cannot be voided because the amount of the card differs from the amount originally released.  Please use the 'Receive Money' option to take money off of this card.")
 
@@ -390,9 +390,9 @@ Partial Public Class ucTransactionList
                         End Try
 
                     End If
-                ElseIf Item(tr).Tag > 0 Then
+                ElseIf SelectedTransaction(tr).Tag > 0 Then
                     Dim TestBalance As New TransactionList
-                    TestBalance.DBFind(True, TransactionList.DBFindEnum.DetailReturningCheckTransID, Item(tr).TransactionID)
+                    TestBalance.DBFind(True, TransactionList.DBFindEnum.DetailReturningCheckTransID, SelectedTransaction(tr).TransactionID)
                     TestBalance.LoadDetailList()
                     For Each Trans As Transaction In TestBalance
                         ' One remitted transaction is enough to block the row.

@@ -62,13 +62,13 @@ Partial Public Class ucVoidTransaction
                 ul.DBFind(libLockdown.UserList.DBFindEnum.UserID, gridTransactions.Selected.Rows(0).Cells("UserID").Value)
                 lblUserName.Text = ul(0).DisplayName
 
-                If gridTransactions.Selected.Rows(0).Cells("Type").Value = Transaction.TransactionType.CheckWrite Then
+                If gridTransactions.Selected.Rows(0).Cells("Type").Value = Transaction.TransactionType.Check Then
                     lblCheckLabel.Visible = True
                     lblCheckNumber.Visible = True
                     lblCheckNumber.Text = CStr(gridTransactions.Selected.Rows(0).Cells("DisplayCheckNumber").Value)
                 End If
 
-                If gridTransactions.Selected.Rows(0).Cells("Type").Value = Transaction.TransactionType.CashDisburse Then
+                If gridTransactions.Selected.Rows(0).Cells("Type").Value = Transaction.TransactionType.CashDisbursement Then
                     lblPaidByLabel.Visible = True
                     lblPaidBy.Visible = True
                     lblPaidToLabel.Visible = True
@@ -194,7 +194,7 @@ Partial Public Class ucVoidTransaction
             e.Row.Cells("Account").Value = clickedFE.DisplayName
             ' The type text depends on which entity the transaction is viewed from, so it uses the
             ' same entity as the Account column.
-            e.Row.Cells("DisplayTypeText").Value = _Transactions.Find(e.Row.Cells("TransactionID").Value).DisplayType(clickedFE)
+            e.Row.Cells("DisplayTypeText").Value = Transactions.Find(e.Row.Cells("TransactionID").Value).DisplayType(clickedFE)
         Else
             e.Row.Cells("Account").Value = ""
         End If
@@ -226,7 +226,7 @@ Partial Public Class ucVoidTransaction
             Return bReturn
         End If
 
-        If Transaction.Type = Transaction.TransactionType.CashDisburse And Transaction.BillType = Transaction.BillTypeEnum.Debit Then
+        If Transaction.Type = Transaction.TransactionType.CashDisbursement And Transaction.BillType = Transaction.BillTypeEnum.Debit Then
             Dim dlr As New DebitReleaseList
             dlr.DBFind(True, DebitReleaseList.DBFindEnum.RelTransactionID, Transaction.TransactionID)
             If dlr.Count > 0 Then
@@ -445,13 +445,13 @@ Partial Public Class ucVoidTransaction
         UpdateDisplay()
     End Sub
 
-    Private Sub TransactionFixed(ByVal Transaction As Transaction)
+    Private Sub TransactionFixed(ByVal Transaction As Transaction) Handles _fixScreen.TransactionFixed
         ' Fix callbacks can arrive after this screen has closed; the grid check skips them then.
         If gridTransactions.IsDisposed Then Exit Sub
         UpdateTransaction(Transaction)
     End Sub
 
-    Private Sub TransactionsFixed(ByVal TransactionList As TransactionList)
+    Private Sub TransactionsFixed(ByVal TransactionList As TransactionList) Handles _fixScreen.TransactionsFixed
         If gridTransactions.IsDisposed Then Exit Sub
         Dim Transaction As Transaction
         For Each Transaction In TransactionList

@@ -1,0 +1,317 @@
+Imports libLockdown
+Imports libLockdown.Globals
+
+''' <summary>
+''' The inventory and sales reports of the inventory report screens: products chosen by list
+''' type and order, sales of the chosen customers in the period.
+''' </summary>
+Partial Module modReports
+
+#Region "Helpers"
+
+    ''' <summary>The products of a list type (active, inactive, kits ...) in the given order.</summary>
+    Public Function GetInventoryProductList(ByVal List As InventoryListType, ByVal Sort As InventorySortOrder, ByVal InventoryLocations As FinancialEntityList) As ProductList
+        Dim Products As New ProductList
+        Products.DBFind(True, ProductList.DBFindEnum.AllProducts, 0)
+        Dim Filter As String = ""
+        Select Case List
+            Case InventoryListType.ActiveProducts : Filter = "IsActive = 1"
+            Case InventoryListType.InactiveProducts : Filter = "IsActive = 0"
+            Case InventoryListType.AllNonKitProducts : Filter = "IsKit = 0"
+            Case InventoryListType.AllActiveNonKitProducts : Filter = "IsKit = 0 AND IsActive = 1"
+            Case InventoryListType.AllInactiveNonKitProducts : Filter = "IsKit = 0 AND IsActive = 0"
+            Case InventoryListType.AllActiveKitProducts : Filter = "IsKit = 1 AND IsActive = 1"
+            Case InventoryListType.AllInactiveKitProducts : Filter = "IsKit = 1 AND IsActive = 0"
+            Case InventoryListType.AllKitProducts : Filter = "IsKit = 1"
+            Case InventoryListType.OnHand : Filter = "QtyOnHand <> 0"
+        End Select
+        Dim Order As String
+        Select Case Sort
+            Case InventorySortOrder.ByDescription : Order = "ShortDescription ASC"
+            Case InventorySortOrder.ByStockLocation, InventorySortOrder.ByBinLocation, InventorySortOrder.BinLocationsOnly : Order = "StockLocation ASC, OrderCode ASC"
+            Case InventorySortOrder.ByProductGroup : Order = "GroupID ASC, OrderCode ASC"
+            Case Else : Order = "OrderCode ASC"
+        End Select
+        Products.ActivateFilter(Filter, Order, DataViewRowState.CurrentRows)
+        Return Products
+    End Function
+
+    Public Function DisplayInventorySort(ByVal Sort As InventorySortOrder) As String
+        Return {"Code", "Description", "Stock Location", "Product Group", "Bin Location", "Bin Locations Only"}(Sort)
+    End Function
+
+    ''' <summary>"All Products", "Active Kit Products" ... , for one inventory location when one is given.</summary>
+    Public Function DisplayInventoryListType(Optional ByVal Location As FinancialEntity = Nothing, Optional ByVal List As InventoryListType = InventoryListType.AllProducts) As String
+        Dim Names As String() = {"", "All Products", "Active Products", "Inactive Products", "All Non-Kit Products", "Active Non-Kit Products", "Inactive Non-Kit Products", "Active Kit Products", "Inactive Kit Products", "All Kit Products", "Products On Hand"}
+        Return Names(List) & If(Location Is Nothing, "", " at " & Location.DisplayName)
+    End Function
+
+    ''' <summary>One to five customers by name, "Multiple Customers" or "All Customers".</summary>
+    Private Function CustomersTitle(ByVal Customers As FinancialEntityList) As String
+        If Customers Is Nothing OrElse Customers.Count = 0 Then Return "All Customers"
+        If Customers.Count > 5 Then Return "Multiple Customers"
+        Dim Names As New List(Of String)
+        For Each Customer As FinancialEntity In Customers
+            Names.Add(Customer.ToString)
+        Next
+        Return String.Join(", ", Names)
+    End Function
+
+    Private Function InventoryLocationsAll() As FinancialEntityList
+        Dim Locations As New FinancialEntityList
+        Locations.DBFind(True, FinancialEntityList.DBFindEnum.dbfFinancialEntityGroupID, FinancialEntity.EntityGroupEnum.Inventory, True)
+        Return Locations
+    End Function
+
+    ''' <summary>The posted invoices (or invoice credits) of the customers in the period.</summary>
+    Private Function CustomerInvoices(ByVal Customers As FinancialEntityList, ByVal StartDate As Date, ByVal EndDate As Date, Optional ByVal Credits As Boolean = False) As TransactionList
+        Dim Invoices As New TransactionList
+        Invoices.DBFind(True, If(Credits, TransactionList.DBFindEnum.CustomerInvoiceCredits, TransactionList.DBFindEnum.CustomerInvoicesAllPosted), 0, 0, StartDate, EndDate, -1, -1, Nothing)
+        If Customers IsNot Nothing AndAlso Customers.Count > 0 Then Invoices.ActivateFilter("PrimaryEntityID IN (" & Customers.BuildEntityIDListString & ")", "DatePosted ASC", DataViewRowState.CurrentRows)
+        Return Invoices
+    End Function
+
+    Private Function SalesSubTitle(ByVal Customers As FinancialEntityList, ByVal Sort As InventorySortOrder, ByVal StartDate As Date, ByVal EndDate As Date) As String
+        Return CustomersTitle(Customers) & " Products by " & DisplayInventorySort(Sort) & " " & StartDate.ToShortDateString & " to " & EndDate.ToShortDateString
+    End Function
+
+#End Region
+
+#Region "Product sales"
+
+    Public Sub RunProductSalesQtyOnlyReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Customers As FinancialEntityList, ByVal StartDate As Date, ByVal EndDate As Date, ByVal List As InventoryListType, ByVal Sort As InventorySortOrder)
+        Dim Locations As FinancialEntityList = InventoryLocationsAll()
+        Dim Report As New rptINVProductSales With {.StartDate = StartDate, .EndDate = EndDate, .Customer = Customers, .InventoryLocations = Locations, .ProductSalesOnlyQty = True}
+        Report.Products = GetInventoryProductList(List, Sort, Locations)
+        ShowTitled(Destination, Report, "Product Sales Quantities", SalesSubTitle(Customers, Sort, StartDate, EndDate))
+    End Sub
+
+    ''' <summary>Sales and profit by product, at the average cost or the last cost, at resident prices or sale prices.</summary>
+    Public Sub RunProductSalesProfitReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Customers As FinancialEntityList, ByVal StartDate As Date, ByVal EndDate As Date, ByVal List As InventoryListType, ByVal Sort As InventorySortOrder, ByVal ShowAvgCost As Boolean, ByVal ShowResidentPrice As Boolean)
+        Dim Locations As FinancialEntityList = InventoryLocationsAll()
+        Dim Report As New rptINVProductSaleProfit With {.StartDate = StartDate, .EndDate = EndDate, .InventoryLocations = Locations, .ShowAvgCost = ShowAvgCost, .ShowResidentPrice = ShowResidentPrice}
+        Report.SetCustomer(Customers)
+        Report.Products = GetInventoryProductList(List, Sort, Locations)
+        ShowTitled(Destination, Report, "Product Sales Profit", SalesSubTitle(Customers, Sort, StartDate, EndDate))
+    End Sub
+
+    ''' <summary>Cost of goods sold by product, at the last cost and/or the average cost.</summary>
+    Public Sub RunProductSalesCOGSReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Customers As FinancialEntityList, ByVal StartDate As Date, ByVal EndDate As Date, ByVal List As InventoryListType, ByVal Sort As InventorySortOrder, ByVal ShowLastCost As Boolean, ByVal ShowAvgCost As Boolean)
+        RunCOGSReport(Destination, New rptINVProductSalesCOGS, Customers, StartDate, EndDate, List, Sort, ShowLastCost, ShowAvgCost)
+    End Sub
+
+    Public Sub RunProductSalesCOGSAltReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Customers As FinancialEntityList, ByVal StartDate As Date, ByVal EndDate As Date, ByVal List As InventoryListType, ByVal Sort As InventorySortOrder, ByVal ShowLastCost As Boolean, ByVal ShowAvgCost As Boolean)
+        RunCOGSReport(Destination, New rptINVProductSalesCOGSAlt, Customers, StartDate, EndDate, List, Sort, ShowLastCost, ShowAvgCost)
+    End Sub
+
+    Private Sub RunCOGSReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Report As Object, ByVal Customers As FinancialEntityList, ByVal StartDate As Date, ByVal EndDate As Date, ByVal List As InventoryListType, ByVal Sort As InventorySortOrder, ByVal ShowLastCost As Boolean, ByVal ShowAvgCost As Boolean)
+        Dim Locations As FinancialEntityList = InventoryLocationsAll()
+        Report.StartDate = StartDate
+        Report.EndDate = EndDate
+        Report.Customer = Customers
+        Report.InventoryLocations = Locations
+        If Locations.Count > 0 Then Report.LastCostInventoryLocation = Locations(0)
+        Report.ShowLastCost = ShowLastCost
+        Report.ShowAvgCost = ShowAvgCost
+        Report.Products = GetInventoryProductList(List, Sort, Locations)
+        ShowTitled(Destination, Report, "Product Sales Cost of Goods Sold", SalesSubTitle(Customers, Sort, StartDate, EndDate))
+    End Sub
+
+    ''' <summary>The commission on each product that one customer sold.</summary>
+    Public Sub RunProductCommissionReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Customer As FinancialEntity, ByVal StartDate As Date, ByVal EndDate As Date, ByVal List As InventoryListType, ByVal Sort As InventorySortOrder)
+        Dim Report As New rptINVProductSaleCommission With {.Customer = Customer, .StartDate = StartDate, .EndDate = EndDate}
+        Report.Products = GetInventoryProductList(List, Sort, InventoryLocationsAll())
+        ShowTitled(Destination, Report, "Product Commissions", Customer.DisplayName & " " & StartDate.ToShortDateString & " to " & EndDate.ToShortDateString)
+    End Sub
+
+    Public Sub RunCustomerCommissionReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Customers As FinancialEntityList, ByVal StartDate As Date, ByVal EndDate As Date, ByVal MultipleCustomers As Boolean)
+        Dim Report As New rptINVCustomerSaleCommission With {.StartDate = StartDate, .EndDate = EndDate}
+        Report.Customers = Customers
+        ShowTitled(Destination, Report, "Customer Commissions", CustomersTitle(Customers) & " " & StartDate.ToShortDateString & " to " & EndDate.ToShortDateString)
+    End Sub
+
+    Public Sub RunSalesTaxByCustomerReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Customers As FinancialEntityList, ByVal StartDate As Date, ByVal EndDate As Date, ByVal List As InventoryListType, ByVal Sort As InventorySortOrder, ByVal AllCustomers As Boolean)
+        Dim Report As New rptINVSalesTaxByCustomer With {.StartDate = StartDate, .EndDate = EndDate}
+        Report.Products = GetInventoryProductList(List, Sort, InventoryLocationsAll())
+        Report.Customers = Customers
+        ShowTitled(Destination, Report, "Sales Tax By Customer", If(AllCustomers, "All Customers", CustomersTitle(Customers)) & " " & StartDate.ToShortDateString & " to " & EndDate.ToShortDateString)
+    End Sub
+
+#End Region
+
+#Region "Customer invoices"
+
+    Public Sub RunINVCustomerSalesSummaryRpt(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Customers As FinancialEntityList, ByVal StartDate As Date, ByVal EndDate As Date, ByVal ShowCOGS As Boolean)
+        Dim Report As New rptINVCustomerSales With {.SinceDate = StartDate, .EndDate = EndDate, .ShowCOGS = ShowCOGS}
+        Dim Accounts As New AccountList
+        Accounts.DBFind(True, AccountList.DBFindEnum.FindByAccountType, AccountList.AccountType.Liability)
+        Report.Accounts = Accounts
+        Report.Customers = Customers
+        Report.Transactions = CustomerInvoices(Customers, StartDate, EndDate)
+        ShowTitled(Destination, Report, "Customer Sales Summary", CustomersTitle(Customers) & " " & StartDate.ToShortDateString & " to " & EndDate.ToShortDateString)
+    End Sub
+
+    Public Sub RunINVCustomerCreditSummaryRpt(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Customers As FinancialEntityList, ByVal StartDate As Date, ByVal EndDate As Date, ByVal ShowCOGS As Boolean)
+        Dim Report As New rptINVCustomerCredits With {.ShowCOGS = ShowCOGS}
+        Report.Customers = Customers
+        Report.Transactions = CustomerInvoices(Customers, StartDate, EndDate, True)
+        ShowTitled(Destination, Report, "Customer Credit Summary", CustomersTitle(Customers) & " " & StartDate.ToShortDateString & " to " & EndDate.ToShortDateString)
+    End Sub
+
+    Public Sub RunCustomerInvoicesReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Customers As FinancialEntityList, ByVal StartDate As Date, ByVal EndDate As Date)
+        Dim Report As New rptINVCustInvoices
+        Report.Transactions = CustomerInvoices(Customers, StartDate, EndDate)
+        ShowTitled(Destination, Report, "Customer Invoices", CustomersTitle(Customers) & " " & StartDate.ToShortDateString & " to " & EndDate.ToShortDateString)
+    End Sub
+
+    Public Sub RunResidentInvoiceSummaryReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Customers As FinancialEntityList, ByVal StartDate As Date, ByVal EndDate As Date, ByVal AllCustomers As Boolean)
+        Dim Report As New rptResidentInvoiceTaxTotal
+        Report.Invoices = CustomerInvoices(If(AllCustomers, Nothing, Customers), StartDate, EndDate)
+        ShowTitled(Destination, Report, "Resident Invoice Summary", If(AllCustomers, "All Customers", CustomersTitle(Customers)) & " " & StartDate.ToShortDateString & " to " & EndDate.ToShortDateString)
+    End Sub
+
+#End Region
+
+#Region "Invoices of a period"
+
+    ''' <summary>
+    ''' Fills an invoice report with one invoice (InvoiceID above 0) or the invoices of the
+    ''' customers in the period, chosen by the credit, collect, indigent and vending views.
+    ''' </summary>
+    Private Sub RunInvoicesReport(ByVal Destination As ViewPrintEnum, ByVal Report As Object, ByVal Title As String, ByVal InvoiceID As Integer, ByVal Customer As FinancialEntity, ByVal Customers As FinancialEntityList, ByVal dtStart As Date, ByVal dtEnd As Date, ByVal ViewCredits As CreditView, ByVal CollectView As CollectView, ByVal IndigentView As IndigentView, ByVal VendingView As VendingView)
+        Dim CustomerName As String = ""
+        Dim SubTitle As String
+        Dim Invoices As New TransactionList
+        If InvoiceID > 0 Then
+            Invoices.DBFind(True, TransactionList.DBFindEnum.general_ID, InvoiceID)
+            Dim InvoiceCustomers As New FinancialEntityList
+            InvoiceCustomers.DBFind(True, FinancialEntityList.DBFindEnum.general_ID, Invoices(0).PrimaryEntityID)
+            CustomerName = InvoiceCustomers(0).DisplayName
+            SubTitle = "Invoice Reference: " & Invoices(0).CustomerInvoiceReference & "   Dated: " & Invoices(0).DatePosted.ToShortDateString
+        Else
+            Invoices = GetInvoicesForPeriodReports(Customer, Customers, dtStart, dtEnd, ViewCredits, CollectView, IndigentView, CustomerName, VendingView)
+            SubTitle = "Invoices " & dtStart.ToShortDateString & " to " & dtEnd.ToShortDateString
+        End If
+        Report.Invoices = Invoices
+        Report.CustomerName = CustomerName
+        ShowTitled(Destination, Report, Title, SubTitle)
+    End Sub
+
+    Public Sub RunINVCustomerResHousingReport(ByVal Destination As ViewPrintEnum, ByVal InvoiceID As Integer, ByVal Customer As FinancialEntity, ByVal Customers As FinancialEntityList, ByVal dtStart As Date, ByVal dtEnd As Date, ByVal ViewCredits As CreditView, ByVal CollectView As CollectView, ByVal IndigentView As IndigentView, ByVal IncludeReceiptNumber As Boolean, ByVal VendingView As VendingView)
+        RunInvoicesReport(Destination, New rptINVCustomerResHousing With {.IncludeReceiptNumber = IncludeReceiptNumber}, "Resident Housing", InvoiceID, Customer, Customers, dtStart, dtEnd, ViewCredits, CollectView, IndigentView, VendingView)
+    End Sub
+
+    Public Sub RunINVCustomerResHousingReportSubtotals(ByVal Destination As ViewPrintEnum, ByVal InvoiceID As Integer, ByVal Customer As FinancialEntity, ByVal Customers As FinancialEntityList, ByVal dtStart As Date, ByVal dtEnd As Date, ByVal ViewCredits As CreditView, ByVal CollectView As CollectView, ByVal IndigentView As IndigentView, ByVal VendingView As VendingView)
+        RunInvoicesReport(Destination, New rptINVCustomerResHousingSubtotals, "Resident Housing Subtotals", InvoiceID, Customer, Customers, dtStart, dtEnd, ViewCredits, CollectView, IndigentView, VendingView)
+    End Sub
+
+    Public Sub RunINVInvoiceResidentsReport(ByVal Destination As ViewPrintEnum, ByVal InvoiceID As Integer, ByVal Customer As FinancialEntity, ByVal Customers As FinancialEntityList, ByVal dtStart As Date, ByVal dtEnd As Date, ByVal ViewCredits As CreditView, ByVal CollectView As CollectView, ByVal IndigentView As IndigentView, ByVal VendingView As VendingView)
+        RunInvoicesReport(Destination, New rptINVInvoiceResidents, "Invoice Residents", InvoiceID, Customer, Customers, dtStart, dtEnd, ViewCredits, CollectView, IndigentView, VendingView)
+    End Sub
+
+    Public Sub RunINVInvoiceResidentsDetailsReport(ByVal Destination As ViewPrintEnum, ByVal InvoiceID As Integer, ByVal Customer As FinancialEntity, ByVal Customers As FinancialEntityList, ByVal dtStart As Date, ByVal dtEnd As Date, ByVal ViewCredits As CreditView, ByVal CollectView As CollectView, ByVal IndigentView As IndigentView, ByVal VendingView As VendingView)
+        RunInvoicesReport(Destination, New rptINVInvoiceResidentsDetails, "Invoice Resident Details", InvoiceID, Customer, Customers, dtStart, dtEnd, ViewCredits, CollectView, IndigentView, VendingView)
+    End Sub
+
+    Public Sub RunINVInvoiceCreditReasonsReport(ByVal Destination As ViewPrintEnum, ByVal InvoiceID As Integer, ByVal Customer As FinancialEntity, ByVal Customers As FinancialEntityList, ByVal dtStart As Date, ByVal dtEnd As Date, ByVal ViewCredits As CreditView, ByVal CollectView As CollectView, ByVal IndigentView As IndigentView, ByVal VendingView As VendingView)
+        RunInvoicesReport(Destination, New rptINVInvoiceCreditReasons, "Invoice Credit Reasons", InvoiceID, Customer, Customers, dtStart, dtEnd, ViewCredits, CollectView, IndigentView, VendingView)
+    End Sub
+
+    Public Sub RunCustomerPeriodInvoiceReport(ByVal Destination As ViewPrintEnum, ByVal InvoiceID As Integer, ByVal Customer As FinancialEntity, ByVal Customers As FinancialEntityList, ByVal dtStart As Date, ByVal dtEnd As Date, ByVal ViewCredits As CreditView, ByVal CollectView As CollectView, ByVal IndigentView As IndigentView, ByVal VendingView As VendingView)
+        Dim CustomerName As String = ""
+        Dim Report As New rptINVCustomerPeriodInvoice With {.StartDate = dtStart, .EndDate = dtEnd}
+        Report.CustomerInvoices = GetInvoicesForPeriodReports(Customer, Customers, dtStart, dtEnd, ViewCredits, CollectView, IndigentView, CustomerName, VendingView)
+        Report.Customers = Customers
+        ShowTitled(Destination, Report, "Customer Period Invoice", CustomerName & " " & dtStart.ToShortDateString & " to " & dtEnd.ToShortDateString)
+    End Sub
+
+    Public Sub RunINVPeriodInvoiceList(ByVal Destination As ViewPrintEnum, ByVal Customers As FinancialEntityList, ByVal dtStart As Date, ByVal dtEnd As Date, ByVal ViewCredits As CreditView, ByVal CollectView As CollectView, ByVal IndigentView As IndigentView, ByVal VendingView As VendingView, ByVal AllCustomers As Boolean)
+        Dim CustomerName As String = ""
+        Dim Report As New rptINVPeriodInvoiceList
+        Report.Invoices = GetInvoicesForPeriodReports(Nothing, If(AllCustomers, New FinancialEntityList, Customers), dtStart, dtEnd, ViewCredits, CollectView, IndigentView, CustomerName, VendingView)
+        ShowTitled(Destination, Report, "Period Invoice List", If(AllCustomers, "All Customers", CustomersTitle(Customers)) & " " & dtStart.ToShortDateString & " to " & dtEnd.ToShortDateString)
+    End Sub
+
+    ''' <summary>The residents of one invoice (InvoiceID above 0) or of the invoices given, subtotalled by the picked housing location.</summary>
+    Public Sub RunCustomerResHousingReportSubtotals(ByVal Destination As ViewPrintEnum, ByVal InvoiceID As Integer, ByVal Customer As FinancialEntity, ByVal Customers As FinancialEntityList, ByVal dtStart As Date, ByVal dtEnd As Date, ByVal ViewCredits As CreditView, ByVal PickedLocation As String, Optional ByVal Invoices As InvoiceList = Nothing)
+        Dim Transactions As New TransactionList
+        If InvoiceID > 0 Then
+            Transactions.DBFind(True, TransactionList.DBFindEnum.InvoiceTransByInvoiceID, InvoiceID)
+        ElseIf Invoices IsNot Nothing Then
+            For Each Invoice As Invoice In Invoices
+                Transactions.DBFind(False, TransactionList.DBFindEnum.InvoiceTransByInvoiceID, Invoice.InvoiceID)
+            Next
+        End If
+        Dim Report As New rptCustomerResHousingSubtotals With {.PickedLocation = PickedLocation, .CustomerName = CustomersTitle(Customers)}
+        Report.Invoices = Transactions
+        ShowTitled(Destination, Report, "Resident Housing Subtotals", If(InvoiceID > 0, "Invoice " & InvoiceID, "Invoices " & dtStart.ToShortDateString & " to " & dtEnd.ToShortDateString))
+    End Sub
+
+    ''' <summary>Prints one customer invoice.</summary>
+    Public Sub RunINVCustomerInvoiceReport(ByVal Destination As ViewPrintEnum, ByVal Invoice As Transaction)
+        Dim Report As New rptINVCustomerInvoice
+        Report.Invoices.DBFind(True, TransactionList.DBFindEnum.general_ID, Invoice.TransactionID)
+        ShowTitled(Destination, Report, "Invoice #" & Invoice.CustomerInvoiceReference, "Dated " & Invoice.DatePosted.ToShortDateString)
+    End Sub
+
+#End Region
+
+
+#Region "One invoice"
+
+    Private Function InvoiceReference(ByVal TransactionID As Integer) As String
+        Dim Invoices As New TransactionList
+        Invoices.DBFind(True, TransactionList.DBFindEnum.general_ID, TransactionID)
+        Return If(Invoices.Count > 0, Invoices(0).CustomerInvoiceReference, TransactionID.ToString)
+    End Function
+
+    ''' <summary>The orders of one invoice that were started over, with who authorized it.</summary>
+    Public Sub RunAuthorizedStartOvers(ByVal Destination As ViewPrintEnum, ByVal TransactionID As Integer)
+        Dim Orders As New CustomerEntityList
+        Orders.DBFind(True, CustomerEntityList.DBFindEnum.OrdersStartedOverByTransactionID, TransactionID)
+        Dim Reference As String = InvoiceReference(TransactionID)
+        ShowTitled(Destination, New rptAuthorizedStartOvers With {.CustomerEntities = Orders, .InvoiceReference = Reference}, "Authorized Start Overs", "Invoice #" & Reference)
+    End Sub
+
+    ''' <summary>The orders of one invoice, those verified, unverified or all as OrdersToShow says.</summary>
+    Public Sub RunINVOrderVerificationReport(ByVal Destination As ViewPrintEnum, ByVal TransactionID As Integer, ByVal OrdersToShow As rptINVOrdersVerified.OrderViewOptions)
+        Dim Orders As New CustomerEntityList
+        Orders.DBFind(True, CustomerEntityList.DBFindEnum.ByTransactionID, TransactionID)
+        ShowTitled(Destination, New rptINVOrdersVerified With {.CustomerEntities = Orders, .OrdersToShow = OrdersToShow}, "Order Verification", "Invoice #" & InvoiceReference(TransactionID))
+    End Sub
+
+    ''' <summary>The back orders one invoice left, by inventory location.</summary>
+    Public Sub RunInvoiceBackOrderReport(ByVal Destination As ViewPrintEnum, ByVal TransactionID As Integer)
+        Dim Invoices As New TransactionList
+        Invoices.DBFind(True, TransactionList.DBFindEnum.general_ID, TransactionID)
+        If Invoices.Count = 0 Then Exit Sub
+        ShowTitled(Destination, New rptBackOrders With {.Transaction = Invoices(0), .InventoryLocations = InventoryLocationsAll()}, "Back Orders", "Invoice #" & Invoices(0).CustomerInvoiceReference)
+    End Sub
+
+#End Region
+
+
+#Region "Tax and daily sales"
+
+    ''' <summary>The sales tax one customer (expense account) collected on each product in the period.</summary>
+    Public Sub RunSalesTaxReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Customer As FinancialEntity, ByVal StartDate As Date, ByVal EndDate As Date, ByVal List As InventoryListType, ByVal Sort As InventorySortOrder)
+        Dim Report As New rptINVSalesTax With {.Customer = Customer, .StartDate = StartDate, .EndDate = EndDate}
+        Report.Products = GetInventoryProductList(List, Sort, InventoryLocationsAll())
+        ShowTitled(Destination, Report, "Sales Tax", Customer.DisplayName & " " & StartDate.ToShortDateString & " to " & EndDate.ToShortDateString)
+    End Sub
+
+    Public Sub RunTaxableSalesByInvoiceReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Customers As FinancialEntityList, ByVal StartDate As Date, ByVal EndDate As Date)
+        Dim Report As New rptINVTaxableSalesByInvoice
+        Report.Invoices = CustomerInvoices(Customers, StartDate, EndDate)
+        ShowTitled(Destination, Report, "Taxable Sales By Invoice", CustomersTitle(Customers) & " " & StartDate.ToShortDateString & " to " & EndDate.ToShortDateString)
+    End Sub
+
+    ''' <summary>The invoices of each day in the period; the report reads them itself.</summary>
+    Public Sub RunDailyInvoicesReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date)
+        ShowTitled(Destination, New rptDailyInvoices With {.StartDate = StartDate, .EndDate = EndDate}, "Daily Invoices", StartDate.ToShortDateString & " to " & EndDate.ToShortDateString)
+    End Sub
+
+#End Region
+
+
+End Module
