@@ -268,7 +268,7 @@ Public Class EntityReleaseList
 
     End Function
 
-    Default Protected Overloads Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
+    Protected Overloads Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
         Get
             Return Item(index)
         End Get

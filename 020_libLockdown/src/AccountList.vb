@@ -826,7 +826,7 @@ Public Class AccountList
                 ' account's AllowedUserID is 0, the current user's ID, or a group the user is
                 ' assigned to. The parameter is added to the shared Database object and joins
                 ' the search run by the DBSelectQuery call below.
-                db.AddSelectParameter(" (BankAccountID = 0 OR BankAccountID IN (SELECT BankAccountID FROM BankAccounts WHERE (AllowedUserID = 0 OR AllowedUserID = " & Globals.GlobalSettings.CurrentUser.UserID & " OR AllowedUserID IN (SELECT GroupID FROM UserGroupAssignments WHERE UserID = " & Globals.GlobalSettings.CurrentUser.UserID.ToString & ")) ))", 0, SearchParameter.ParamTestEnum.SQL)
+                db.AddSelectParameter(" (BankAccountID = 0 OR BankAccountID IN (SELECT BankAccountID FROM BankAccounts WHERE (AllowedUserID = 0 OR AllowedUserID = " & Globals.GlobalSettings.CurrentUser.UserID & " OR AllowedUserID IN (SELECT GroupID FROM UserGroupAssignments WHERE UserID = " & Globals.GlobalSettings.CurrentUser.UserID.ToString & ")) ))", 0, SearchParameter.ParamTestEnum.Passthrough)
             End If
 
             Select Case Type
@@ -852,7 +852,7 @@ Public Class AccountList
                     If BankAccountList IsNot Nothing AndAlso BankAccountList.Count > 0 Then
                         db.AddSelectParameter("BankAccountID", BankAccountList.MakeBankAccountListString, SearchParameter.ParamTestEnum.InList)
                     End If
-                    db.AddSelectParameter("Balance", "0", SearchParameter.ParamTestEnum.IsLessThan)
+                    db.AddSelectParameter("Balance", "0", SearchParameter.ParamTestEnum.LessThan)
                     db.DBSelectQuery(ClearRecords, _ds, da, "AccountNumber", Value)
                 ' These searches take two values and are handled by the six-argument overload;
                 ' here they always throw.
@@ -865,14 +865,14 @@ Public Class AccountList
                     db.AddSelectParameter("EntityID", Value)
                     ' AccountID is added with test None only to order the rows by ascending
                     ' account ID.
-                    db.AddSelectParameter("AccountID", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
+                    db.AddSelectParameter("AccountID", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
                     db.DBSelectQuery(ClearRecords, _ds, da)
                 Case DBFindEnum.AccountIDList
                     'Value is a list of account IDs
                     db.DBSelectQuery(ClearRecords, _ds, da, "AccountID", Value, SearchParameter.ParamTestEnum.InList)
                 Case DBFindEnum.All
                     ' All means every account whose AccountNumber is not 0.
-                    db.DBSelectQuery(ClearRecords, _ds, da, "AccountNumber", "0", SearchParameter.ParamTestEnum.IsNotEqual)
+                    db.DBSelectQuery(ClearRecords, _ds, da, "AccountNumber", "0", SearchParameter.ParamTestEnum.NotEqual)
                 Case Else
                     Throw New Exception("Unknown Type " & Type.ToString)
             End Select
@@ -930,7 +930,7 @@ Public Class AccountList
             '	the data is NOT cached, so we need to query the DB.
 
             If BypassBankAccountRestriction = False Then
-                db.AddSelectParameter(" (BankAccountID = 0 OR BankAccountID IN (SELECT BankAccountID FROM BankAccounts WHERE (AllowedUserID = 0 OR AllowedUserID = " & Globals.GlobalSettings.CurrentUser.UserID & " OR AllowedUserID IN (SELECT GroupID FROM UserGroupAssignments WHERE UserID = " & Globals.GlobalSettings.CurrentUser.UserID.ToString & ")) ))", 0, SearchParameter.ParamTestEnum.SQL)
+                db.AddSelectParameter(" (BankAccountID = 0 OR BankAccountID IN (SELECT BankAccountID FROM BankAccounts WHERE (AllowedUserID = 0 OR AllowedUserID = " & Globals.GlobalSettings.CurrentUser.UserID & " OR AllowedUserID IN (SELECT GroupID FROM UserGroupAssignments WHERE UserID = " & Globals.GlobalSettings.CurrentUser.UserID.ToString & ")) ))", 0, SearchParameter.ParamTestEnum.Passthrough)
             End If
 
             Select Case Type
@@ -954,11 +954,11 @@ Public Class AccountList
 
                     db.AddJoinParameter("Accounts.EntityID", "Entities.EntityID")
                     db.AddSelectParameter("Entities.IsActive", 0)
-                    db.AddSelectParameter("DATEDIFF(day, Entities.DateClosed, '" & rundate & "') >= " & cutoffdays1, 0, SearchParameter.ParamTestEnum.SQL)
-                    If Globals.GlobalSettings.UserOptions.DebtLetter3Enabled AndAlso cutoffdays2 < cutoffdays1 Then db.AddSelectParameter("DATEDIFF(day, Entities.DateClosed, '" & rundate & "') < " & cutoffdays2, 0, SearchParameter.ParamTestEnum.SQL)
-                    db.AddSelectParameter("Accounts.Balance", cutoffbalance, SearchParameter.ParamTestEnum.IsGreaterThan)
+                    db.AddSelectParameter("DATEDIFF(day, Entities.DateClosed, '" & rundate & "') >= " & cutoffdays1, 0, SearchParameter.ParamTestEnum.Passthrough)
+                    If Globals.GlobalSettings.UserOptions.DebtLetter3Enabled AndAlso cutoffdays2 < cutoffdays1 Then db.AddSelectParameter("DATEDIFF(day, Entities.DateClosed, '" & rundate & "') < " & cutoffdays2, 0, SearchParameter.ParamTestEnum.Passthrough)
+                    db.AddSelectParameter("Accounts.Balance", cutoffbalance, SearchParameter.ParamTestEnum.GreaterThan)
                     db.AddSelectParameter("Accounts.AccountNumber", Value2, SearchParameter.ParamTestEnum.Equal)
-                    db.AddSelectParameter("Entities.EntityID", Value1, SearchParameter.ParamTestEnum.IsEqualToNocase)
+                    db.AddSelectParameter("Entities.EntityID", Value1, SearchParameter.ParamTestEnum.Equal)
                     db.DBSelectQuery(ClearRecords, _ds, da)
                 ' Letter 3 uses its own cutoff and minimum, also divided by 100, with no upper
                 ' limit on days closed.
@@ -969,17 +969,17 @@ Public Class AccountList
 
                     db.AddJoinParameter("Accounts.EntityID", "Entities.EntityID")
                     db.AddSelectParameter("Entities.IsActive", 0)
-                    db.AddSelectParameter("DATEDIFF(day, Entities.DateClosed, '" & rundate & "') >= " & cutoffdays2, 0, SearchParameter.ParamTestEnum.SQL)
-                    db.AddSelectParameter("Accounts.Balance", cutoffbalance, SearchParameter.ParamTestEnum.IsGreaterThan)
+                    db.AddSelectParameter("DATEDIFF(day, Entities.DateClosed, '" & rundate & "') >= " & cutoffdays2, 0, SearchParameter.ParamTestEnum.Passthrough)
+                    db.AddSelectParameter("Accounts.Balance", cutoffbalance, SearchParameter.ParamTestEnum.GreaterThan)
                     db.AddSelectParameter("Accounts.AccountNumber", Value2, SearchParameter.ParamTestEnum.Equal)
-                    db.AddSelectParameter("Entities.EntityID", Value1, SearchParameter.ParamTestEnum.IsEqualToNocase)
+                    db.AddSelectParameter("Entities.EntityID", Value1, SearchParameter.ParamTestEnum.Equal)
                     db.DBSelectQuery(ClearRecords, _ds, da)
                 ' Value1 is the sub-account key and Value2 the account number. Only
                 ' debit-normal accounts with a positive balance qualify.
                 Case DBFindEnum.AllDebtAccountsBySubAccount
                     db.AddSelectParameter("SubAccountKey", Value1)
                     db.AddSelectParameter("AccountNumber", Value2)
-                    db.AddSelectParameter("Balance", 0, SearchParameter.ParamTestEnum.IsGreaterThan)
+                    db.AddSelectParameter("Balance", 0, SearchParameter.ParamTestEnum.GreaterThan)
                     db.AddSelectParameter("IsDebitBalance", 1)
 
                     db.DBSelectQuery(ClearRecords, _ds, da)
@@ -1000,7 +1000,7 @@ Public Class AccountList
                 ' negative, qualifies.
                 Case DBFindEnum.AllDebtWithBalanceByEntity
                     db.AddSelectParameter("AccountNumber", AccountList.AccountType.ASSET_RESIDENT_DEBT)
-                    db.AddSelectParameter("Balance", 0, SearchParameter.ParamTestEnum.IsNotEqual)
+                    db.AddSelectParameter("Balance", 0, SearchParameter.ParamTestEnum.NotEqual)
                     db.AddSelectParameter("SubAccountKey", Value1)
                     db.AddSelectParameter("EntityID", Value2)
 
@@ -1027,11 +1027,11 @@ Public Class AccountList
 
                     db.AddJoinParameter("Accounts.EntityID", "Entities.EntityID")
                     db.AddSelectParameter("Entities.IsActive", 0)
-                    db.AddSelectParameter("DATEDIFF(day, Entities.DateClosed, '" & rundate & "') >= " & cutoffdays1, 0, SearchParameter.ParamTestEnum.SQL)
-                    If Globals.GlobalSettings.UserOptions.DebtLetter3Enabled AndAlso cutoffdays2 <> 0 Then db.AddSelectParameter("DATEDIFF(day, Entities.DateClosed, '" & rundate & "') < " & cutoffdays2, 0, SearchParameter.ParamTestEnum.SQL)
-                    db.AddSelectParameter("Accounts.Balance", cutoffbalance, SearchParameter.ParamTestEnum.IsGreaterThan)
+                    db.AddSelectParameter("DATEDIFF(day, Entities.DateClosed, '" & rundate & "') >= " & cutoffdays1, 0, SearchParameter.ParamTestEnum.Passthrough)
+                    If Globals.GlobalSettings.UserOptions.DebtLetter3Enabled AndAlso cutoffdays2 <> 0 Then db.AddSelectParameter("DATEDIFF(day, Entities.DateClosed, '" & rundate & "') < " & cutoffdays2, 0, SearchParameter.ParamTestEnum.Passthrough)
+                    db.AddSelectParameter("Accounts.Balance", cutoffbalance, SearchParameter.ParamTestEnum.GreaterThan)
                     db.AddSelectParameter("Accounts.AccountNumber", Value2, SearchParameter.ParamTestEnum.Equal)
-                    db.AddSelectParameter("Entities.EntityID", Value1, SearchParameter.ParamTestEnum.IsEqualToNocase)
+                    db.AddSelectParameter("Entities.EntityID", Value1, SearchParameter.ParamTestEnum.Equal)
                     db.DBSelectQuery(ClearRecords, _ds, da)
                 Case DBFindEnum.DebtLetter3DebtAccounts
                     Dim cutoffdays As Integer = Globals.GlobalSettings.UserOptions.DebtLetter3CutoffDays()
@@ -1040,10 +1040,10 @@ Public Class AccountList
 
                     db.AddJoinParameter("Accounts.EntityID", "Entities.EntityID")
                     db.AddSelectParameter("Entities.IsActive", 0)
-                    db.AddSelectParameter("DATEDIFF(day, Entities.DateClosed, '" & rundate & "') >= " & cutoffdays, 0, SearchParameter.ParamTestEnum.SQL)
-                    db.AddSelectParameter("Accounts.Balance", cutoffbalance, SearchParameter.ParamTestEnum.IsGreaterThan)
+                    db.AddSelectParameter("DATEDIFF(day, Entities.DateClosed, '" & rundate & "') >= " & cutoffdays, 0, SearchParameter.ParamTestEnum.Passthrough)
+                    db.AddSelectParameter("Accounts.Balance", cutoffbalance, SearchParameter.ParamTestEnum.GreaterThan)
                     db.AddSelectParameter("Accounts.AccountNumber", Value2, SearchParameter.ParamTestEnum.Equal)
-                    db.AddSelectParameter("Entities.EntityID", Value1, SearchParameter.ParamTestEnum.IsEqualToNocase)
+                    db.AddSelectParameter("Entities.EntityID", Value1, SearchParameter.ParamTestEnum.Equal)
                     db.DBSelectQuery(ClearRecords, _ds, da)
                 Case DBFindEnum.AllDebtAccountsBySubAccount
                     Globals.GlobalSettings.AccountCache.CopyInto(_ds, "SubAccountKey = " & Value1 & " AND AccountNumber = " & Value2 & " AND Balance > 0 AND IsDebitBalance = 1")
@@ -1055,7 +1055,7 @@ Public Class AccountList
                 Case DBFindEnum.AllByEntitySortASCByAccountID
                 Case DBFindEnum.AllDebtWithBalanceByEntity
                     db.AddSelectParameter("AccountNumber", AccountList.AccountType.ASSET_RESIDENT_DEBT)
-                    db.AddSelectParameter("Balance", 0, SearchParameter.ParamTestEnum.IsNotEqual)
+                    db.AddSelectParameter("Balance", 0, SearchParameter.ParamTestEnum.NotEqual)
                     db.AddSelectParameter("SubAccountKey", Value1)
                     db.AddSelectParameter("EntityID", Value2)
 

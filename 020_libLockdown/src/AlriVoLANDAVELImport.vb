@@ -12,7 +12,7 @@ Public Class AlriVoLANDAVELImport
     ''' The source path is fixed when the object is built, so a later change to the import folder
     ''' does not reach an existing instance.
     ''' </summary>
-    Private _Database As Database = New Database(DataProviderType.Access, "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & IO.Path.Combine(Globals.GlobalSettings.UserOptions.ImportFolder(""), "MasterData.mdb"))
+    Private _Database As Database = New Database(DataProviderType.OLEDB, "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & IO.Path.Combine(Globals.GlobalSettings.UserOptions.ImportFolder(""), "MasterData.mdb"))
     ''' <summary>
     ''' Digits are separators here so that parts(0) is the leading non-digit prefix of the cell
     ''' code, which becomes Location1.

@@ -82,7 +82,7 @@ Public Class AutoCreditPosting
                                         If Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.IsAdmin) AndAlso GlobalSettings.Facilities.Count > 1 Then 'get all entities in facilities user can access
                                             _EntityLists.DBFind(True, FinancialEntityList.DBFindEnum.WithPendingCreditForSaleEntitiesNoVend, GlobalSettings.UserOptions.DefaultSaleEntityID, GlobalSettings.UserOptions.IndigentSalesEntityID, False)
                                         Else
-                                            _EntityLists.DBFind(True, FinancialEntityList.DBFindEnum.WithPendingCreditsNoVend, 0, Nothing, Nothing, False, _EntityFilterRestrictions, _EntityRestrictionRules, clDatabase.SearchParameterGroup.LogicalOperationEnum.[And])
+                                            _EntityLists.DBFind(True, FinancialEntityList.DBFindEnum.WithPendingCreditsNoVend, 0, Nothing, Nothing, False, _EntityFilterRestrictions, _EntityRestrictionRules, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
                                         End If
 
                                         ' The list only decides whether to invoice.

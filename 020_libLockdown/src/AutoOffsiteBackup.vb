@@ -481,9 +481,9 @@ Public Class AutoOffsiteBackupList
         _iCurrentRow = 0
         Select Case DBFindType
             Case DBFindEnum.ByAutoOffsiteBackupID
-                db.AddSelectParameter("AutoOffsiteBackupID", Value, SearchParameter.ParamTestEnum.EqualTo, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("AutoOffsiteBackupID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
             Case DBFindEnum.ByBackupStatus
-                db.AddSelectParameter("BackupStatus", Value, SearchParameter.ParamTestEnum.EqualTo, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("BackupStatus", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
             Case Else
                 Throw New NotImplementedException(DBFindType.ToString)
         End Select

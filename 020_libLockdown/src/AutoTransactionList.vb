@@ -66,20 +66,20 @@ Public Class AutoTransactionList
         _iCurrentRow = 0
         Select Case Type
             Case DBFindEnum.ActiveByEntityID
-                Database.AddSelectParameter("EntityID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal_To)
-                Database.AddSelectParameter("IsActive", True, clDatabase.SearchParameter.ParamTestEnum.Equal_To)
+                Database.AddSelectParameter("EntityID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                Database.AddSelectParameter("IsActive", True, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 ' TestNothing adds no condition here; this parameter only orders the results by
                 ' DateStart.
-                Database.AddSelectParameter("DateStart", 0, clDatabase.SearchParameter.ParamTestEnum.TestNothing, clDatabase.SearchParameter.OrderCriteriaEnum.OrderDec)
+                Database.AddSelectParameter("DateStart", 0, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Descending)
                 Database.DBSelectQuery(True, _ds, CType(adp, SqlDataAdapter))
 
             Case DBFindEnum.ByID
-                Database.DBSelectQuery(True, _ds, CType(adp, SqlDataAdapter), "AutoTransactionID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal_To)
+                Database.DBSelectQuery(True, _ds, CType(adp, SqlDataAdapter), "AutoTransactionID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
             Case DBFindEnum.ByEntityID
-                Database.AddSelectParameter("EntityID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal_To)
-                Database.AddSelectParameter("IsActive", 0, clDatabase.SearchParameter.ParamTestEnum.TestNothing, clDatabase.SearchParameter.OrderCriteriaEnum.OrderDec)
-                Database.AddSelectParameter("DateStart", 0, clDatabase.SearchParameter.ParamTestEnum.TestNothing, clDatabase.SearchParameter.OrderCriteriaEnum.OrderDec)
+                Database.AddSelectParameter("EntityID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                Database.AddSelectParameter("IsActive", 0, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Descending)
+                Database.AddSelectParameter("DateStart", 0, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Descending)
                 Database.DBSelectQuery(True, _ds, CType(adp, SqlDataAdapter))
 
             Case DBFindEnum.All
@@ -88,51 +88,51 @@ Public Class AutoTransactionList
                 Database.DBSelectQuery(True, _ds, CType(adp, SqlDataAdapter), "AutoTransactionID", "0", clDatabase.SearchParameter.ParamTestEnum.GreaterThan)
 
             Case DBFindEnum.DueBeforeDate
-                Database.AddSelectParameter("DateNextDue", Value, clDatabase.SearchParameter.ParamTestEnum.Less_Than_Or_Equal_To)
-                Database.AddSelectParameter("IsActive", True, clDatabase.SearchParameter.ParamTestEnum.Equal_To)
-                Database.AddSelectParameter("DateStart", 0, clDatabase.SearchParameter.ParamTestEnum.TestNothing, clDatabase.SearchParameter.OrderCriteriaEnum.OrderAsc)
+                Database.AddSelectParameter("DateNextDue", Value, clDatabase.SearchParameter.ParamTestEnum.LessThanOrEqual)
+                Database.AddSelectParameter("IsActive", True, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                Database.AddSelectParameter("DateStart", 0, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
                 Database.DBSelectQuery(True, _ds, CType(adp, SqlDataAdapter))
 
             Case DBFindEnum.ByComment
-                Database.AddSelectParameter("Comment", Value, clDatabase.SearchParameter.ParamTestEnum.Equal_To)
+                Database.AddSelectParameter("Comment", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 Database.DBSelectQuery(True, _ds, CType(adp, SqlDataAdapter))
 
             Case DBFindEnum.ActiveOnDateByResidentAndFund
                 ' Group 1 ANDs its members and holds group 2, which ORs the two DateDisabled
                 ' tests. A row matches if it was assigned before the date and its DateDisabled is
                 ' either after the date or equal to the literal.
-                Database.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.LogicalAnd)
-                Database.AddSelectGroup(2, 1, clDatabase.SearchParameterGroup.LogicalOperationEnum.LogicalOr)
+                Database.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
+                Database.AddSelectGroup(2, 1, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
                 Database.AddSelectParameter("DateAssigned", Value, clDatabase.SearchParameter.ParamTestEnum.LessThan, , , 1)
                 Database.AddSelectParameter("DateDisabled", Value, clDatabase.SearchParameter.ParamTestEnum.GreaterThan, , , 2)
-                Database.AddSelectParameter("DateDisabled", "1/1/1900", clDatabase.SearchParameter.ParamTestEnum.Equal_To, , , 2)
-                Database.AddSelectParameter("EntityID", Value2, clDatabase.SearchParameter.ParamTestEnum.Equal_To)
-                Database.AddSelectParameter("SecEntityID", Value3, clDatabase.SearchParameter.ParamTestEnum.Equal_To)
+                Database.AddSelectParameter("DateDisabled", "1/1/1900", clDatabase.SearchParameter.ParamTestEnum.Equal, , , 2)
+                Database.AddSelectParameter("EntityID", Value2, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                Database.AddSelectParameter("SecEntityID", Value3, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 ' An empty value with TestNothing only adds ordering by AutoTransactionID.
-                Database.AddSelectParameter("AutoTransactionID", "", clDatabase.SearchParameter.ParamTestEnum.TestNothing, clDatabase.SearchParameter.OrderCriteriaEnum.OrderAsc)
+                Database.AddSelectParameter("AutoTransactionID", "", clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
                 Database.DBSelectQuery(True, _ds, CType(adp, SqlDataAdapter))
 
             Case DBFindEnum.ByIDList
                 ' Value is a list of desired auto transaction ids delimited by commas
-                Database.AddSelectParameter("AutoTransactionID", Value, clDatabase.SearchParameter.ParamTestEnum.InList, clDatabase.SearchParameter.OrderCriteriaEnum.OrderAsc)
+                Database.AddSelectParameter("AutoTransactionID", Value, clDatabase.SearchParameter.ParamTestEnum.InList, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
                 Database.DBSelectQuery(True, _ds, CType(adp, SqlDataAdapter))
 
             Case DBFindEnum.ActiveByProcessingMethodAndResidentIDList
                 ' Value is a list of desired entity ids delimited by commas
                 Database.AddSelectParameter("EntityID", Value, clDatabase.SearchParameter.ParamTestEnum.InList)
-                Database.AddSelectParameter("IsActive", True, clDatabase.SearchParameter.ParamTestEnum.Equal_To)
+                Database.AddSelectParameter("IsActive", True, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 ' Value2 is the processing method and Value is the comma-delimited entity ID list.
-                Database.AddSelectParameter("ProcessingMethod", Value2, clDatabase.SearchParameter.ParamTestEnum.Equal_To)
+                Database.AddSelectParameter("ProcessingMethod", Value2, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 Database.DBSelectQuery(True, _ds, CType(adp, SqlDataAdapter))
 
             Case DBFindEnum.ActiveByResidentIDList
                 Database.AddSelectParameter("EntityID", Value, clDatabase.SearchParameter.ParamTestEnum.InList)
-                Database.AddSelectParameter("IsActive", True, clDatabase.SearchParameter.ParamTestEnum.Equal_To)
+                Database.AddSelectParameter("IsActive", True, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 Database.DBSelectQuery(True, _ds, CType(adp, SqlDataAdapter))
 
             Case DBFindEnum.ByPeriodTypeAndLength
-                Database.AddSelectParameter("PeriodType", Value, clDatabase.SearchParameter.ParamTestEnum.Equal_To)
-                Database.AddSelectParameter("PeriodLength", Value2, clDatabase.SearchParameter.ParamTestEnum.Equal_To)
+                Database.AddSelectParameter("PeriodType", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                Database.AddSelectParameter("PeriodLength", Value2, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 Database.DBSelectQuery(True, _ds, CType(adp, SqlDataAdapter))
         End Select
 

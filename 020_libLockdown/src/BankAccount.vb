@@ -123,7 +123,7 @@ Public Class BankAccount
             Return (_Accounts)
         End Get
     End Property
-    Public Property AllowedUserID() As Integer
+    Public Property AllowedUserID() As Integer Implements ISecurityItem.AllowedUserID
         Get
             Return (_row.AllowedUserID)
         End Get

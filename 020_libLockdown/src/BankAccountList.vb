@@ -113,17 +113,17 @@ Public Class BankAccountList
 
         Select Case Type
             Case DBFindEnum.ByID
-                db.DBSelectQuery(ClearRecords, _ds, da, "BankAccountID", Value, SearchParameter.ParamTestEnum.EqualTo)
+                db.DBSelectQuery(ClearRecords, _ds, da, "BankAccountID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
             Case DBFindEnum.All
                 ' BankAccountID <> 0 is used as a match-all condition, and Value is ignored.
-                db.DBSelectQuery(ClearRecords, _ds, da, "BankAccountID", "0", SearchParameter.ParamTestEnum.NotEqualTo)
+                db.DBSelectQuery(ClearRecords, _ds, da, "BankAccountID", "0", clDatabase.SearchParameter.ParamTestEnum.NotEqual)
 
             Case DBFindEnum.ByAccountNumber
-                db.DBSelectQuery(ClearRecords, _ds, da, "BankAccountNumber", Value, SearchParameter.ParamTestEnum.EqualTo)
+                db.DBSelectQuery(ClearRecords, _ds, da, "BankAccountNumber", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
             Case DBFindEnum.WithUnpostedPreorders
-                db.AddSelectParameter(" BankAccountID IN (SELECT BankAccountID FROM Entities where EntityID IN (SELECT OrderEntityID FROM Preorders WHERE IsPosted=0)) ", 0, SearchParameter.ParamTestEnum.Custom, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter(" BankAccountID IN (SELECT BankAccountID FROM Entities where EntityID IN (SELECT OrderEntityID FROM Preorders WHERE IsPosted=0)) ", 0, clDatabase.SearchParameter.ParamTestEnum.Passthrough, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
                 db.DBSelectQuery(ClearRecords, _ds, da)
                 ' If no account has unposted preorders, the list falls back to the trust fund
                 ' account. That call clears the list and applies the user restriction again.
@@ -133,14 +133,14 @@ Public Class BankAccountList
 
 
             Case DBFindEnum.WithUnpostedCredits
-                db.AddSelectParameter(" BankAccountID IN (SELECT BankAccountID FROM Entities where EntityID IN (SELECT OrderEntityID FROM InvoiceDetails WHERE QtyPendingCredit > 0)) ", 0, SearchParameter.ParamTestEnum.Custom, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter(" BankAccountID IN (SELECT BankAccountID FROM Entities where EntityID IN (SELECT OrderEntityID FROM InvoiceDetails WHERE QtyPendingCredit > 0)) ", 0, clDatabase.SearchParameter.ParamTestEnum.Passthrough, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
                 db.DBSelectQuery(ClearRecords, _ds, da)
                 If Me.Count < 1 Then
                     DBFind(DBFindEnum.ByID, GlobalSettings.UserOptions.BankAccountIDTrustFund)
                 End If
 
             Case DBFindEnum.WithUnpostedHandheldTransactions
-                db.AddSelectParameter(" BankAccountID IN (SELECT BankAccountID FROM Entities where EntityID IN (SELECT EntityID FROM HandheldTransactions WHERE IsPosted=0)) ", 0, SearchParameter.ParamTestEnum.Custom, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter(" BankAccountID IN (SELECT BankAccountID FROM Entities where EntityID IN (SELECT EntityID FROM HandheldTransactions WHERE IsPosted=0)) ", 0, clDatabase.SearchParameter.ParamTestEnum.Passthrough, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
                 db.DBSelectQuery(ClearRecords, _ds, da)
                 If Me.Count < 1 Then
                     DBFind(DBFindEnum.ByID, GlobalSettings.UserOptions.BankAccountIDTrustFund)
@@ -152,41 +152,41 @@ Public Class BankAccountList
 
                 db.AddJoinParameter("BankAccounts.BankAccountID", "Accounts.BankAccountID")
                 db.AddJoinParameter("Accounts.EntityID", "Entities.EntityID")
-                db.AddSelectParameter("Accounts.BankAccountID", Value, SearchParameter.ParamTestEnum.Like)
-                db.AddSelectParameter("Accounts.Balance", 0, SearchParameter.ParamTestEnum.NotEqualTo)
+                db.AddSelectParameter("Accounts.BankAccountID", Value, clDatabase.SearchParameter.ParamTestEnum.LikeString)
+                db.AddSelectParameter("Accounts.Balance", 0, clDatabase.SearchParameter.ParamTestEnum.NotEqual)
 
                 ' The criteria nest by the group numbers passed. Group 3 (Or) sits under 0 and
                 ' holds 4 and 5 (And). Group 4 holds 6 (And), which holds 10 (Or). Group 5
                 ' holds 7 (Or), which holds 8 and 9 (And). Renumbering a group means updating
                 ' every parameter that names it.
-                db.AddSelectGroup(3, 0, SearchParameterGroup.LogicalOperationEnum.Or_)
-                db.AddSelectGroup(4, 3, SearchParameterGroup.LogicalOperationEnum.And_)
-                db.AddSelectParameter("Entities.PrimarySavingsBankAccountID", Value, SearchParameter.ParamTestEnum.EqualTo, SearchParameter.OrderCriteriaEnum.Ascending, False, 4)
-                db.AddSelectParameter("Entities.PrimarySavingsBankAccountID", 0, SearchParameter.ParamTestEnum.NotEqualTo, SearchParameter.OrderCriteriaEnum.Ascending, False, 4)
+                db.AddSelectGroup(3, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                db.AddSelectGroup(4, 3, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
+                db.AddSelectParameter("Entities.PrimarySavingsBankAccountID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 4)
+                db.AddSelectParameter("Entities.PrimarySavingsBankAccountID", 0, clDatabase.SearchParameter.ParamTestEnum.NotEqual, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 4)
 
-                db.AddSelectGroup(6, 4, SearchParameterGroup.LogicalOperationEnum.And_)
-                db.AddSelectGroup(10, 6, SearchParameterGroup.LogicalOperationEnum.Or_)
-                db.AddSelectParameter("Accounts.SubAccountKey", ResidentBalanceType.ResidentBalanceTypeEnum.Savings, SearchParameter.ParamTestEnum.EqualTo, SearchParameter.OrderCriteriaEnum.Ascending, False, 10)
-                db.AddSelectParameter("Accounts.SubAccountKey", ResidentBalanceType.ResidentBalanceTypeEnum.SavingsSecondary, SearchParameter.ParamTestEnum.EqualTo, SearchParameter.OrderCriteriaEnum.Ascending, False, 10)
-                db.AddSelectParameter("Accounts.SubAccountKey", ResidentBalanceType.ResidentBalanceTypeEnum.SavingsMedical, SearchParameter.ParamTestEnum.EqualTo, SearchParameter.OrderCriteriaEnum.Ascending, False, 10)
-                db.AddSelectParameter("Accounts.AccountNumber", AccountList.AccountType.LIAB_RESIDENT_BALANCES, SearchParameter.ParamTestEnum.EqualTo, SearchParameter.OrderCriteriaEnum.Ascending, False, 6)
+                db.AddSelectGroup(6, 4, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
+                db.AddSelectGroup(10, 6, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                db.AddSelectParameter("Accounts.SubAccountKey", ResidentBalanceType.ResidentBalanceTypeEnum.Savings, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 10)
+                db.AddSelectParameter("Accounts.SubAccountKey", ResidentBalanceType.ResidentBalanceTypeEnum.SavingsSecondary, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 10)
+                db.AddSelectParameter("Accounts.SubAccountKey", ResidentBalanceType.ResidentBalanceTypeEnum.SavingsMedical, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 10)
+                db.AddSelectParameter("Accounts.AccountNumber", AccountList.AccountType.LIAB_RESIDENT_BALANCES, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 6)
 
-                db.AddSelectGroup(5, 3, SearchParameterGroup.LogicalOperationEnum.And_)
-                db.AddSelectParameter("Entities.BankAccountID", Value, SearchParameter.ParamTestEnum.EqualTo, SearchParameter.OrderCriteriaEnum.Ascending, False, 5)
-                db.AddSelectParameter("Entities.BankAccountID", 0, SearchParameter.ParamTestEnum.NotEqualTo, SearchParameter.OrderCriteriaEnum.Ascending, False, 5)
+                db.AddSelectGroup(5, 3, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
+                db.AddSelectParameter("Entities.BankAccountID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 5)
+                db.AddSelectParameter("Entities.BankAccountID", 0, clDatabase.SearchParameter.ParamTestEnum.NotEqual, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 5)
 
-                db.AddSelectGroup(7, 5, SearchParameterGroup.LogicalOperationEnum.Or_)
-                db.AddSelectGroup(8, 7, SearchParameterGroup.LogicalOperationEnum.And_)
-                db.AddSelectParameter("Accounts.SubAccountKey", ResidentBalanceType.ResidentBalanceTypeEnum.Main, SearchParameter.ParamTestEnum.EqualTo, SearchParameter.OrderCriteriaEnum.Ascending, False, 8)
-                db.AddSelectParameter("Accounts.AccountNumber", AccountList.AccountType.LIAB_RESIDENT_BALANCES, SearchParameter.ParamTestEnum.EqualTo, SearchParameter.OrderCriteriaEnum.Ascending, False, 8)
+                db.AddSelectGroup(7, 5, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                db.AddSelectGroup(8, 7, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
+                db.AddSelectParameter("Accounts.SubAccountKey", ResidentBalanceType.ResidentBalanceTypeEnum.Main, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 8)
+                db.AddSelectParameter("Accounts.AccountNumber", AccountList.AccountType.LIAB_RESIDENT_BALANCES, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 8)
 
-                db.AddSelectGroup(9, 7, SearchParameterGroup.LogicalOperationEnum.And_)
-                db.AddSelectParameter("Accounts.AccountNumber", AccountList.AccountType.LIAB_FUND_BALANCE, SearchParameter.ParamTestEnum.EqualTo, SearchParameter.OrderCriteriaEnum.Ascending, False, 9)
+                db.AddSelectGroup(9, 7, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
+                db.AddSelectParameter("Accounts.AccountNumber", AccountList.AccountType.LIAB_FUND_BALANCE, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 9)
 
                 ' An entity can have a different sub account key in the ledger reference but still share the main
                 ' Account for Savings Secondary and Savings Medical
                 ' These savings accounts should not be settled to the check the saving bank account id cannot equal the primary bank account id
-                db.AddSelectParameter(" ((Accounts.BankAccountID <> Entities.BankAccountID and (Accounts.SubAccountKey = 1 OR (Entities.LedgerReference > 0 AND Entities.LedgerReference = Accounts.SubAccountKey)) ) OR (Accounts.BankAccountID  <> Entities.PrimarySavingsBankAccountID and (Accounts.SubAccountKey = 2 or Accounts.SubAccountKey = 5 OR (Entities.LedgerReference > 0 AND Entities.LedgerReference = Accounts.SubAccountKey))))", 0, SearchParameter.ParamTestEnum.Custom)
+                db.AddSelectParameter(" ((Accounts.BankAccountID <> Entities.BankAccountID and (Accounts.SubAccountKey = 1 OR (Entities.LedgerReference > 0 AND Entities.LedgerReference = Accounts.SubAccountKey)) ) OR (Accounts.BankAccountID  <> Entities.PrimarySavingsBankAccountID and (Accounts.SubAccountKey = 2 or Accounts.SubAccountKey = 5 OR (Entities.LedgerReference > 0 AND Entities.LedgerReference = Accounts.SubAccountKey))))", 0, clDatabase.SearchParameter.ParamTestEnum.Passthrough)
                 ' This search always clears the list, whatever ClearRecords is.
                 db.DBSelectQuery(True, _ds, da, -1, True)
 
@@ -376,7 +376,7 @@ Public Class BankAccountList
     Public Sub AddUserRestriction(ByVal DB As clDatabase.Database, ByVal ByPassUserRestriction As Boolean)
         If GlobalSettings.CurrentUser IsNot Nothing AndAlso GlobalSettings.CurrentUser.UserID > 0 AndAlso Not ByPassUserRestriction Then
             DB.AddSelectParameter(" (AllowedUserID = " & GlobalSettings.CurrentUser.UserID.ToString & " OR AllowedUserID = 0 OR AllowedUserID IN (SELECT GroupID FROM UserGroupAssignments WHERE UserID = " &
-                                 GlobalSettings.CurrentUser.UserID.ToString & "))", 0, SearchParameter.ParamTestEnum.Custom)
+                                 GlobalSettings.CurrentUser.UserID.ToString & "))", 0, clDatabase.SearchParameter.ParamTestEnum.Passthrough)
         End If
     End Sub
     ''' <summary>

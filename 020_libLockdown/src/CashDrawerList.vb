@@ -98,21 +98,21 @@ Public Class CashDrawerList
             Case DBFindEnum.AllBookingKiosk
                 ' Booking kiosk drawers are those whose ID is stored in a Registry row named
                 ' KioskCashDrawer.
-                DB.AddSelectParameter(" CashDrawerID IN (SELECT Value FROM Registry WHERE Name = 'KioskCashDrawer')", 0, clDatabase.SearchParameter.ParamTestEnum.Custom)
+                DB.AddSelectParameter(" CashDrawerID IN (SELECT Value FROM Registry WHERE Name = 'KioskCashDrawer')", 0, clDatabase.SearchParameter.ParamTestEnum.Passthrough)
                 DB.DBSelectQuery(True, _ds, DA)
             Case DBFindEnum.AllActiveNotKiosk
                 DB.AddSelectParameter("PettyCashDrawer", "0")
                 DB.AddSelectParameter("IsKiosk", "0")
                 ' Excludes both drawers flagged IsKiosk and the booking kiosk drawer listed in the
                 ' Registry.
-                DB.AddSelectParameter(" CashDrawerID NOT IN (SELECT Value FROM Registry WHERE Name = 'KioskCashDrawer')", 0, clDatabase.SearchParameter.ParamTestEnum.Custom)
+                DB.AddSelectParameter(" CashDrawerID NOT IN (SELECT Value FROM Registry WHERE Name = 'KioskCashDrawer')", 0, clDatabase.SearchParameter.ParamTestEnum.Passthrough)
                 DB.AddSelectParameter("IsActive", "1")
                 DB.DBSelectQuery(True, _ds, DA)
             Case DBFindEnum.ByInList
                 DB.DBSelectQuery(True, _ds, DA, "CashDrawerID", Value, clDatabase.SearchParameter.ParamTestEnum.InList)
             Case DBFindEnum.ByName
                 ' Prefix match on the name: a Value of Fr matches Front and Friday.
-                DB.DBSelectQuery(True, _ds, DA, "Name", Value, clDatabase.SearchParameter.ParamTestEnum.StartsWith)
+                DB.DBSelectQuery(True, _ds, DA, "Name", Value, clDatabase.SearchParameter.ParamTestEnum.LikeString)
             Case DBFindEnum.ByATMCode
                 DB.AddSelectParameter("IsActive", "1")
                 DB.AddSelectParameter("IsKiosk", "1")
@@ -123,8 +123,8 @@ Public Class CashDrawerList
                 ' FillPercent 85 qualifies, while AlertPercent 0 never does. Results are sorted by
                 ' name.
                 DB.AddSelectParameter("AlertPercent", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThan)
-                DB.AddSelectParameter("FillPercent >= AlertPercent", "", clDatabase.SearchParameter.ParamTestEnum.Custom, clDatabase.SearchParameter.OrderCriteriaEnum.None)
-                DB.AddSelectParameter("Name", "", clDatabase.SearchParameter.ParamTestEnum.None, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
+                DB.AddSelectParameter("FillPercent >= AlertPercent", "", clDatabase.SearchParameter.ParamTestEnum.Passthrough, clDatabase.SearchParameter.OrderCriteriaEnum.None)
+                DB.AddSelectParameter("Name", "", clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
                 DB.DBSelectQuery(True, _ds, DA)
         End Select
 
@@ -151,7 +151,7 @@ Public Class CashDrawerList
         End If
     End Function
 
-    Protected Default Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
+    Protected Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
         Get
             Return Item(index)
         End Get
@@ -293,7 +293,7 @@ Public Class CashDrawerList
         If Not Globals.GlobalSettings.CurrentUser Is Nothing Then
             If Globals.GlobalSettings.CurrentUser.UserID > 0 Then
                 If Not BypassUserRestriction Then
-                    DB.AddSelectParameter(" (AllowedUserID = " & Globals.GlobalSettings.CurrentUser.UserID.ToString & " OR AllowedUserID = 0 OR AllowedUserID IN (SELECT GroupID FROM UserGroupAssignments WHERE UserID = " & Globals.GlobalSettings.CurrentUser.UserID.ToString & "))", 0, clDatabase.SearchParameter.ParamTestEnum.Custom)
+                    DB.AddSelectParameter(" (AllowedUserID = " & Globals.GlobalSettings.CurrentUser.UserID.ToString & " OR AllowedUserID = 0 OR AllowedUserID IN (SELECT GroupID FROM UserGroupAssignments WHERE UserID = " & Globals.GlobalSettings.CurrentUser.UserID.ToString & "))", 0, clDatabase.SearchParameter.ParamTestEnum.Passthrough)
                 End If
             End If
         End If

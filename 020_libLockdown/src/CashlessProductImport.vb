@@ -167,7 +167,7 @@ Public Class CashlessProductImport
                 P.SalePrice = IL.Price
                 P.ShortDescription = IL.Description
 
-                ItemGroup = New clDatabase.ProductGroup
+                ItemGroup = New libLockdown.ProductGroup
                 ItemGroup = _ProductGroups.Find(ProductGroupList.FindEnum.ByGroupName, IL.ProductGroup.Trim)
 
                 If ItemGroup Is Nothing Then
@@ -207,7 +207,7 @@ Public Class CashlessProductImport
                 End If
 
                 If IL.Restriction = "Male" Then
-                    MaleRestriction = New clDatabase.RestrictionLimit
+                    MaleRestriction = New libLockdown.RestrictionLimit
                     MaleRestriction = _FemaleRestrictionLimits.Find(RestrictionLimitList.FindEnum.ByProductID, P.ProductID)
 
                     If MaleRestriction Is Nothing Then
@@ -225,7 +225,7 @@ Public Class CashlessProductImport
                         End If
                     End If
 
-                    FemaleRestriction = New clDatabase.RestrictionLimit
+                    FemaleRestriction = New libLockdown.RestrictionLimit
                     FemaleRestriction = _MaleRestrictionLimits.Find(RestrictionLimitList.FindEnum.ByProductID, P.ProductID)
 
                     If FemaleRestriction IsNot Nothing Then
@@ -233,7 +233,7 @@ Public Class CashlessProductImport
                         FemaleRestriction.DBUpdate()
                     End If
                 ElseIf IL.Restriction = "Female" Then
-                    FemaleRestriction = New clDatabase.RestrictionLimit
+                    FemaleRestriction = New libLockdown.RestrictionLimit
                     FemaleRestriction = _MaleRestrictionLimits.Find(RestrictionLimitList.FindEnum.ByProductID, P.ProductID)
 
                     If FemaleRestriction Is Nothing Then
@@ -250,7 +250,7 @@ Public Class CashlessProductImport
                         End If
                     End If
 
-                    MaleRestriction = New clDatabase.RestrictionLimit
+                    MaleRestriction = New libLockdown.RestrictionLimit
                     MaleRestriction = _FemaleRestrictionLimits.Find(RestrictionLimitList.FindEnum.ByProductID, P.ProductID)
 
                     If MaleRestriction IsNot Nothing Then
@@ -258,14 +258,14 @@ Public Class CashlessProductImport
                         MaleRestriction.DBUpdate()
                     End If
                 ElseIf IL.Restriction = "Both" Then
-                    MaleRestriction = New clDatabase.RestrictionLimit
+                    MaleRestriction = New libLockdown.RestrictionLimit
                     MaleRestriction = _MaleRestrictionLimits.Find(RestrictionLimitList.FindEnum.ByProductID, P.ProductID)
                     If MaleRestriction IsNot Nothing Then
                         MaleRestriction.Delete()
                         MaleRestriction.DBUpdate()
                     End If
 
-                    FemaleRestriction = New clDatabase.RestrictionLimit
+                    FemaleRestriction = New libLockdown.RestrictionLimit
 
                     FemaleRestriction = _FemaleRestrictionLimits.Find(RestrictionLimitList.FindEnum.ByProductID, P.ProductID)
 
@@ -285,7 +285,7 @@ Public Class CashlessProductImport
                 ' one. Existing rows are left as they are.
                 If _ProductPriceList.Count <> _PriceListList.Count OrElse ProductPrice Is Nothing Then
                     Dim ProductPriceList As New ProductPriceList
-                    ProductPriceList.DBFind(clDatabase.ProductPriceList.DBFindEnum.ByProductID, P.ProductID)
+                    ProductPriceList.DBFind(libLockdown.ProductPriceList.DBFindEnum.ByProductID, P.ProductID)
                     Dim PriceLists As New PriceListList
                     PriceLists.DBFind(PriceListList.DBFindEnum.All, , True)
                     For Each P1 As PriceList In PriceLists

@@ -77,7 +77,7 @@ Public Class ContactList
                 db.AddSelectParameter("Type", Value2)
                 ' ContactID has no test here and only sets ascending order, so FindPrimary and
                 ' FindAlternate return the lowest ContactID of each type.
-                db.AddSelectParameter("ContactID", 0, ParamTestEnum.None, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
+                db.AddSelectParameter("ContactID", 0, ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
                 db.AddSelectParameter("IsActive", 1)
                 db.DBSelectQuery(ClearRecords, _ds, DataAdapter)
             Case DBFindEnum.EntityIDListAndType
@@ -89,14 +89,14 @@ Public Class ContactList
             Case DBFindEnum.ByEntityIDAndTypeIncludeInactive
                 db.AddSelectParameter("EntityID", Value1)
                 db.AddSelectParameter("Type", Value2)
-                db.AddSelectParameter("ContactID", 0, ParamTestEnum.None, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
+                db.AddSelectParameter("ContactID", 0, ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
                 db.DBSelectQuery(ClearRecords, _ds, DataAdapter)
         End Select
     End Function
-    Function DBFind(ByVal Type As DBFindEnum, ByVal Value)
+    Function DBFind(ByVal Type As DBFindEnum, ByVal Value As Object)
         DBFind(True, Type, Value)
     End Function
-    Function DBFind(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, ByVal Value)
+    Function DBFind(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, ByVal Value As Object)
         Dim db As clDatabase.Database = GlobalSettings.Database
         Dim DataAdapter As IDbDataAdapter = GlobalSettings.Database.TableAdapters.Contacts.DataAdapter
         If (ClearRecords) Then
@@ -117,23 +117,23 @@ Public Class ContactList
             Case DBFindEnum.AllForActiveEntities
                 ' SubSelect passes this clause as raw SQL. It keeps active contacts whose entity
                 ' is also active.
-                db.DBSelectQuery(ClearRecords, _ds, DataAdapter, " IsActive = 1 AND EntityID IN (SELECT EntityID From Entities WHERE IsActive = 1)", 0, ParamTestEnum.SubSelect)
+                db.DBSelectQuery(ClearRecords, _ds, DataAdapter, " IsActive = 1 AND EntityID IN (SELECT EntityID From Entities WHERE IsActive = 1)", 0, ParamTestEnum.Passthrough)
             Case DBFindEnum.EntityIDList
                 If Not IsSafeIDList(Value.ToString) Then Throw New ArgumentException("Invalid ID list.")
                 ' The text follows IN directly, so the value must carry its own parentheses, as in
                 ' "(3,7)".
-                db.AddSelectParameter(" IsActive = 1 AND EntityID IN " + Value.ToString, 0, ParamTestEnum.SubSelect)
+                db.AddSelectParameter(" IsActive = 1 AND EntityID IN " + Value.ToString, 0, ParamTestEnum.Passthrough)
                 db.DBSelectQuery(ClearRecords, _ds, DataAdapter)
             Case DBFindEnum.EntityIDListAll
                 If Not IsSafeIDList(Value.ToString) Then Throw New ArgumentException("Invalid ID list.")
-                db.AddSelectParameter("EntityID IN " + Value.ToString, 0, ParamTestEnum.SubSelect)
+                db.AddSelectParameter("EntityID IN " + Value.ToString, 0, ParamTestEnum.Passthrough)
                 db.DBSelectQuery(ClearRecords, _ds, DataAdapter)
             Case DBFindEnum.ByGUIDRef
                 db.AddSelectParameter("GUIDRef", Value)
                 db.DBSelectQuery(ClearRecords, _ds, DataAdapter)
             Case DBFindEnum.ByIDList
                 If Not IsSafeIDList(Value.ToString) Then Throw New ArgumentException("Invalid ID list.")
-                db.AddSelectParameter(" IsActive = 1 AND ContactID IN " + Value.ToString, 0, ParamTestEnum.SubSelect)
+                db.AddSelectParameter(" IsActive = 1 AND ContactID IN " + Value.ToString, 0, ParamTestEnum.Passthrough)
                 db.DBSelectQuery(ClearRecords, _ds, DataAdapter)
         End Select
     End Function
@@ -156,7 +156,7 @@ Public Class ContactList
             Return New Contact(Rows(0))
         End If
     End Function
-    Public Function Find(ByVal Type As FindEnum, ByVal Value) As Contact
+    Public Function Find(ByVal Type As FindEnum, ByVal Value As Object) As Contact
         Dim Rows() As dsContacts.ContactsRow
         Select Case Type
             Case FindEnum.ByContactID
@@ -214,7 +214,7 @@ Public Class ContactList
 
 #Region "BaseTable Methods"
 
-    Default Protected Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
+    Protected Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
         Get
             Return Me.Item(index)
         End Get

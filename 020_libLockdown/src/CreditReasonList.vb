@@ -86,16 +86,16 @@ Inherits TableCollectionBase(Of CreditReason)
             ' Current means IsUpdated = 0 throughout this method. CreditReasonID 0 is left out of
             ' the All*Current loads only.
             Case DBFindEnum.AllCurrent
-                db.AddSelectParameter("CreditReasonID", 0, ParamTestEnum.not_equal, OrderCriteriaEnum.NONE, False, 0)
+                db.AddSelectParameter("CreditReasonID", 0, ParamTestEnum.NotEqual, OrderCriteriaEnum.NONE, False, 0)
                 db.AddSelectParameter("IsUpdated", 0, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
 
             Case DBFindEnum.AllLocalCurrent
-                db.AddSelectParameter("CreditReasonID", 0, ParamTestEnum.not_equal, OrderCriteriaEnum.NONE, False, 0)
+                db.AddSelectParameter("CreditReasonID", 0, ParamTestEnum.NotEqual, OrderCriteriaEnum.NONE, False, 0)
                 db.AddSelectParameter("IsUpdated", 0, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
                 db.AddSelectParameter("CreditReasonType", CreditReason.CreditReasonTypes.Local, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
 
             Case DBFindEnum.AllImportedCurrent
-                db.AddSelectParameter("CreditReasonID", 0, ParamTestEnum.not_equal, OrderCriteriaEnum.NONE, False, 0)
+                db.AddSelectParameter("CreditReasonID", 0, ParamTestEnum.NotEqual, OrderCriteriaEnum.NONE, False, 0)
                 db.AddSelectParameter("IsUpdated", 0, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
                 db.AddSelectParameter("CreditReasonType", CreditReason.CreditReasonTypes.Imported, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
 
@@ -129,7 +129,7 @@ Inherits TableCollectionBase(Of CreditReason)
             ' Mass and IXVELIO cases below follow the same pattern for their own credit kinds.
             ' Value gives the IsActive state to match.
             Case DBFindEnum.LocalActiveNormalCreditReasons
-                db.AddSelectGroup(1, 0, LogicalOperationEnum.AND_Operator)
+                db.AddSelectGroup(1, 0, LogicalOperationEnum.AndOperation)
                 db.AddSelectParameter("IsActive", Value, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
                 db.AddSelectParameter("IsUpdated", 0, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
                 db.AddSelectParameter("CreditReasonType", CreditReason.CreditReasonTypes.Local, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
@@ -139,7 +139,7 @@ Inherits TableCollectionBase(Of CreditReason)
                 db.AddSelectParameter("CreditType", CreditReason.CreditTypes.NormalAndMassAndIXVELIOCredit, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 1)
 
             Case DBFindEnum.LocalActiveMassCreditReasons
-                db.AddSelectGroup(1, 0, LogicalOperationEnum.AND_Operator)
+                db.AddSelectGroup(1, 0, LogicalOperationEnum.AndOperation)
                 db.AddSelectParameter("IsActive", Value, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
                 db.AddSelectParameter("IsUpdated", 0, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
                 db.AddSelectParameter("CreditReasonType", CreditReason.CreditReasonTypes.Local, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
@@ -149,7 +149,7 @@ Inherits TableCollectionBase(Of CreditReason)
                 db.AddSelectParameter("CreditType", CreditReason.CreditTypes.NormalAndMassAndIXVELIOCredit, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 1)
 
             Case DBFindEnum.LocalActiveIXVELIOCreditReasons
-                db.AddSelectGroup(1, 0, LogicalOperationEnum.AND_Operator)
+                db.AddSelectGroup(1, 0, LogicalOperationEnum.AndOperation)
                 db.AddSelectParameter("IsActive", Value, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
                 db.AddSelectParameter("IsUpdated", 0, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
                 db.AddSelectParameter("CreditReasonType", CreditReason.CreditReasonTypes.Local, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
@@ -159,7 +159,7 @@ Inherits TableCollectionBase(Of CreditReason)
                 db.AddSelectParameter("CreditType", CreditReason.CreditTypes.NormalAndMassAndIXVELIOCredit, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 1)
 
             Case DBFindEnum.ImportedActiveNormalCreditReasons
-                db.AddSelectGroup(1, 0, LogicalOperationEnum.AND_Operator)
+                db.AddSelectGroup(1, 0, LogicalOperationEnum.AndOperation)
                 db.AddSelectParameter("IsActive", Value, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
                 db.AddSelectParameter("IsUpdated", 0, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
                 db.AddSelectParameter("CreditReasonType", CreditReason.CreditReasonTypes.Imported, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
@@ -169,7 +169,7 @@ Inherits TableCollectionBase(Of CreditReason)
                 db.AddSelectParameter("CreditType", CreditReason.CreditTypes.NormalAndMassAndIXVELIOCredit, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 1)
 
             Case DBFindEnum.ImportedActiveMassCreditReasons
-                db.AddSelectGroup(1, 0, LogicalOperationEnum.AND_Operator)
+                db.AddSelectGroup(1, 0, LogicalOperationEnum.AndOperation)
                 db.AddSelectParameter("IsActive", Value, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
                 db.AddSelectParameter("IsUpdated", 0, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
                 db.AddSelectParameter("CreditReasonType", CreditReason.CreditReasonTypes.Imported, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
@@ -179,7 +179,7 @@ Inherits TableCollectionBase(Of CreditReason)
                 db.AddSelectParameter("CreditType", CreditReason.CreditTypes.NormalAndMassAndIXVELIOCredit, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 1)
 
             Case DBFindEnum.ImportedActiveIXVELIOCreditReasons
-                db.AddSelectGroup(1, 0, LogicalOperationEnum.AND_Operator)
+                db.AddSelectGroup(1, 0, LogicalOperationEnum.AndOperation)
                 db.AddSelectParameter("IsActive", Value, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
                 db.AddSelectParameter("IsUpdated", 0, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
                 db.AddSelectParameter("CreditReasonType", CreditReason.CreditReasonTypes.Imported, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)

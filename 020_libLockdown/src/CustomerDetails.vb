@@ -54,23 +54,23 @@ Public Class CustomerDetailList
       MyBase._iCurrentRow = 0
       Select Case Type
         Case DBFindEnum.ByID
-          .DBSelectQuery(ClearRecords, _ds, DataAdapter, "DetailID", Value, clDatabase.SearchParameter.ParamTestEnum.IsEqual)
+          .DBSelectQuery(ClearRecords, _ds, DataAdapter, "DetailID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
         Case DBFindEnum.All
           ' All matches only positive DetailIDs, so unsaved rows with negative ids are never part
           ' of this query.
-          .DBSelectQuery(ClearRecords, _ds, DataAdapter, "DetailID", "0", clDatabase.SearchParameter.ParamTestEnum.IsGreaterThen)
+          .DBSelectQuery(ClearRecords, _ds, DataAdapter, "DetailID", "0", clDatabase.SearchParameter.ParamTestEnum.GreaterThan)
         Case DBFindEnum.ByEntityID
-          .DBSelectQuery(ClearRecords, _ds, DataAdapter, "EntityID", Value, clDatabase.SearchParameter.ParamTestEnum.IsEqual)
+          .DBSelectQuery(ClearRecords, _ds, DataAdapter, "EntityID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
         Case DBFindEnum.ByPriceListID
-          .DBSelectQuery(ClearRecords, _ds, DataAdapter, "PriceListID", Value, clDatabase.SearchParameter.ParamTestEnum.IsEqual)
+          .DBSelectQuery(ClearRecords, _ds, DataAdapter, "PriceListID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
         Case DBFindEnum.ByBulkPriceListID
-          .DBSelectQuery(ClearRecords, _ds, DataAdapter, "BulkPriceListID", Value, clDatabase.SearchParameter.ParamTestEnum.IsEqual)
+          .DBSelectQuery(ClearRecords, _ds, DataAdapter, "BulkPriceListID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
         Case DBFindEnum.ByEntityIDList
           .DBSelectQuery(ClearRecords, _ds, DataAdapter, "EntityID", Value, clDatabase.SearchParameter.ParamTestEnum.InList)
         Case DBFindEnum.ByWebPackEmailCode
-          .DBSelectQuery(ClearRecords, _ds, DataAdapter, "WebPackEmailCode", Value, clDatabase.SearchParameter.ParamTestEnum.IsEqual)
+          .DBSelectQuery(ClearRecords, _ds, DataAdapter, "WebPackEmailCode", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
         Case DBFindEnum.ByVendingLocationID
-          .DBSelectQuery(ClearRecords, _ds, DataAdapter, "VendingLocationID", Value, clDatabase.SearchParameter.ParamTestEnum.IsEqual)
+          .DBSelectQuery(ClearRecords, _ds, DataAdapter, "VendingLocationID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
         Case DBFindEnum.ByPriceListIDList
           .DBSelectQuery(ClearRecords, _ds, DataAdapter, "PriceListID", Value, clDatabase.SearchParameter.ParamTestEnum.InList)
       End Select
@@ -115,7 +115,7 @@ Public Class CustomerDetailList
   End Function
 
   'shouldn't need this method 'cause of base class
-  Default Protected Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
+  Protected Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
     Get
       Return Me.Item(index)
     End Get

@@ -5,7 +5,7 @@ Imports clDatabase
 ''' lookup and enumeration all work on the one CustomerEntities table.
 ''' </summary>
 Public Class CustomerEntityList
-	Inherits clDatabase.TableCollectionBase(Of CustomerEntity)
+	Inherits TableCollectionBase(Of CustomerEntity)
 	Protected _ds As clDatabase.dsCustomerEntities
 	Protected _table As clDatabase.dsCustomerEntities.CustomerEntitiesDataTable
 
@@ -74,46 +74,46 @@ Public Class CustomerEntityList
 			Case DBFindEnum.ByTransactionID
 				' Val takes the leading number of the value, so "12abc" becomes 12 and text with
 				' no number becomes 0.
-				db.DBSelectQuery(ClearRecords, Me._ds, da, "CustomerEntityID IN (SELECT CustomerEntityID from InventoryDetails where TransactionID = " & Val(Value) & ")", 0, clDatabase.SearchParameter.ParamTestEnum.InQuery)
+				db.DBSelectQuery(ClearRecords, Me._ds, da, "CustomerEntityID IN (SELECT CustomerEntityID from InventoryDetails where TransactionID = " & Val(Value) & ")", 0, clDatabase.SearchParameter.ParamTestEnum.Passthrough)
 
 			Case DBFindEnum.ByTransactionIDList
 				' Value is put into the query as it stands and must already be a parenthesized
 				' list, such as "(5,7)" from BuildTransactionIDList.
-				db.DBSelectQuery(ClearRecords, Me._ds, da, "CustomerEntityID IN (SELECT CustomerEntityID FROM InventoryDetails where TransactionID IN " & Value & ")", 0, clDatabase.SearchParameter.ParamTestEnum.InQuery)
+				db.DBSelectQuery(ClearRecords, Me._ds, da, "CustomerEntityID IN (SELECT CustomerEntityID FROM InventoryDetails where TransactionID IN " & Value & ")", 0, clDatabase.SearchParameter.ParamTestEnum.Passthrough)
 
 			Case DBFindEnum.ByID
-				db.DBSelectQuery(ClearRecords, Me._ds, da, "CustomerEntityID", Value, clDatabase.SearchParameter.ParamTestEnum.EqualTo)
+				db.DBSelectQuery(ClearRecords, Me._ds, da, "CustomerEntityID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
 			' Picked here means any DatePicked other than 1/1/1900.
 			Case DBFindEnum.Picked
-				db.DBSelectQuery(ClearRecords, Me._ds, da, "DatePicked", "1/1/1900", clDatabase.SearchParameter.ParamTestEnum.NotEqualTo)
+				db.DBSelectQuery(ClearRecords, Me._ds, da, "DatePicked", "1/1/1900", clDatabase.SearchParameter.ParamTestEnum.NotEqual)
 
 			Case DBFindEnum.VerifiedOnDateForCustomer
-				db.AddSelectParameter("IsVerified", True, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+				db.AddSelectParameter("IsVerified", True, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
 				' These two bounds cover the whole calendar day, from midnight to MaxDayDate of
 				' the same date. Value2 is the customer site to match.
-				db.AddSelectParameter("DateVerified", CDate(Value).Date, clDatabase.SearchParameter.ParamTestEnum.GreaterThanEqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
-				db.AddSelectParameter("DateVerified", MaxDayDate(CDate(Value)), clDatabase.SearchParameter.ParamTestEnum.LessThanEqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
-				db.AddSelectParameter("CustomerSiteID", Value2, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+				db.AddSelectParameter("DateVerified", CDate(Value).Date, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+				db.AddSelectParameter("DateVerified", MaxDayDate(CDate(Value)), clDatabase.SearchParameter.ParamTestEnum.LessThanOrEqual, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+				db.AddSelectParameter("CustomerSiteID", Value2, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
 				db.DBSelectQuery(ClearRecords, Me._ds, da)
 
 			Case DBFindEnum.AllOrdersStartedOver
-				db.AddSelectParameter("StartOverUserID", "''", clDatabase.SearchParameter.ParamTestEnum.IsNotNull, clDatabase.SearchParameter.OrderCriteriaEnum.Descending, False, 0)
+				db.AddSelectParameter("StartOverUserID", "''", clDatabase.SearchParameter.ParamTestEnum.NotNull, clDatabase.SearchParameter.OrderCriteriaEnum.Descending, False, 0)
 				db.DBSelectQuery(ClearRecords, Me._ds, da)
 
 			Case DBFindEnum.OrdersStartedOverByTransactionID
-				db.AddSelectParameter("StartOverUserID", "", clDatabase.SearchParameter.ParamTestEnum.IsNotNull, clDatabase.SearchParameter.OrderCriteriaEnum.Descending, False, 0)
-				db.AddSelectParameter("CustomerEntityID IN (SELECT CustomerEntityID from InventoryDetails Where TransactionID = " & Val(Value) & ")", 0, clDatabase.SearchParameter.ParamTestEnum.InQuery, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+				db.AddSelectParameter("StartOverUserID", "", clDatabase.SearchParameter.ParamTestEnum.NotNull, clDatabase.SearchParameter.OrderCriteriaEnum.Descending, False, 0)
+				db.AddSelectParameter("CustomerEntityID IN (SELECT CustomerEntityID from InventoryDetails Where TransactionID = " & Val(Value) & ")", 0, clDatabase.SearchParameter.ParamTestEnum.Passthrough, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
 				db.AddSelectParameter("TransactionID", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThan, clDatabase.SearchParameter.OrderCriteriaEnum.Descending, False, 0)
 				db.DBSelectQuery(ClearRecords, Me._ds, da)
 
 			' The join to TransactionDetails lets indigent transactions be excluded. TransactionID
 			' above 0 leaves out rows with no transaction.
 			Case DBFindEnum.ByPostingIDNoIndigent
-				db.AddSelectParameter("CustomerEntities.PostingID", Value, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+				db.AddSelectParameter("CustomerEntities.PostingID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
 				db.AddSelectParameter("CustomerEntities.TransactionID", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThan, clDatabase.SearchParameter.OrderCriteriaEnum.Descending, False, 0)
 				db.AddJoinParameter("CustomerEntities.TransactionID", "TransactionDetails.TransactionID")
-				db.AddSelectParameter("TransactionDetails.IsIndigent", False, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+				db.AddSelectParameter("TransactionDetails.IsIndigent", False, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
 				db.DBSelectQuery(ClearRecords, Me._ds, da)
 
 		End Select
@@ -134,8 +134,8 @@ Public Class CustomerEntityList
 
         Select Case Type
             Case DBFindEnum.Picked
-                db.AddSelectParameter("DatePicked", DateStart, clDatabase.SearchParameter.ParamTestEnum.GreaterThanEqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
-                db.AddSelectParameter("DatePicked", DateEnd, clDatabase.SearchParameter.ParamTestEnum.LessThanEqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("DatePicked", DateStart, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("DatePicked", DateEnd, clDatabase.SearchParameter.ParamTestEnum.LessThanOrEqual, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
                 db.DBSelectQuery(ClearRecords, Me._ds, da)
 
             Case Else
@@ -156,7 +156,7 @@ Public Class CustomerEntityList
 
         Select Case Type
             Case DBCountEnum.ByTransactionID
-                db.AddSelectParameter("TransactionID", Value1, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("TransactionID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
                 Return db.DBCountQuery(da, "TransactionID")
 
             Case Else
@@ -220,7 +220,7 @@ Public Class CustomerEntityList
 
 #Region " TypedCollectionBase Overrides "
 
-    Default Protected Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
+    Protected Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
         Get
             Return Me.Item(index)
         End Get

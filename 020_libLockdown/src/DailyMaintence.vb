@@ -164,7 +164,7 @@ Public Class DailyMaintence
                 ' With no restriction configured, EntitiesExcluded is Nothing rather than an
                 ' empty list.
                 If rl IsNot Nothing AndAlso rl.Count > 0 Then
-                    exccludedEntityList.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.InactiveGroup, FinancialEntity.EntityGroupEnum.Resident, Nothing, Nothing, rl, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperator)
+                    exccludedEntityList.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.InactiveGroup, FinancialEntity.EntityGroupEnum.Resident, Nothing, Nothing, rl, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
                 Else
                     exccludedEntityList = Nothing
                 End If

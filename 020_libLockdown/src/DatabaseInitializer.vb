@@ -28,7 +28,7 @@ Public Class DatabaseInitializer
 
         Dim oLoginAdaptors As New SiteDataAdaptors
 
-        GlobalSettings.SiteDatabase = New Database(DataProviderType.SqlClient, GlobalSettings.StationConfig.Item("TFSites")) 'apply the tempfund connectionstring
+        GlobalSettings.SiteDatabase = New Database(DataProviderType.SQLSERVER, GlobalSettings.StationConfig.DBConnectString("TFSites")) 'apply the tempfund connectionstring
         GlobalSettings.SiteDatabase.TableAdapters.Add("Sites", New dsSitesTableAdapters.SitesTableAdapter)
         GlobalSettings.SiteDatabase.TableAdapters.Add("Stations", New dsStationsTableAdapters.StationsTableAdapter)
         GlobalSettings.SiteDatabase.TableAdapters.Sites = DirectCast(GlobalSettings.SiteDatabase.TableAdapters.Item1("Sites"), dsSitesTableAdapters.SitesTableAdapter)
@@ -99,7 +99,7 @@ Public Class DatabaseInitializer
     Public Sub InitializeSite(Site As Site, ProcessType As Update.ProcessTypes, Username As String, doDBLoad As Boolean)
         'Create database connection object
         Try
-            GlobalSettings.Database = New Database(DataProviderType.SqlClient, GlobalSettings.StationConfig.Item(Site.DBName), GlobalSettings.StationConfig.SQLTimeout) 'apply the tempfund connectionstring
+            GlobalSettings.Database = New Database(DataProviderType.SQLSERVER, GlobalSettings.StationConfig.DBConnectString(Site.DBName), GlobalSettings.StationConfig.SQLTimeout) 'apply the tempfund connectionstring
             GlobalSettings.LoadSite(Site.SiteID)
             GlobalSettings.LoadStation()
 

@@ -693,7 +693,7 @@ Partial Public Class DatabaseUpgrade
         Dim Setting As Boolean
 
         'set bill on book in = to the auto bill setting
-        Setting = GlobalSettings.UserOptions.BillOnBookinDate
+        Setting = GlobalSettings.UserOptions.XJailAutoBillOnBookinDate
         GlobalSettings.UserOptions.AutoBillOnBookin = Setting
 
     End Function

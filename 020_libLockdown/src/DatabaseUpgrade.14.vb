@@ -447,13 +447,13 @@ Partial Public Class DatabaseUpgrade
         ' follows the same order.
         check = GlobalSettings.UserOptions.CheckPrintingCustomTextControls
 
-        GlobalSettings.Registry.SaveSettingPriorityDB("CheckPrintingCustomTextControls", clDatabase.Registry.Priority.System, database)
+        GlobalSettings.Registry.SaveSettingPriorityDB("CheckPrintingCustomTextControls", clDatabase.Registry.Priority.Global, database)
 
         GlobalSettings.UserOptions.CheckPrintingCustomTextControls = check
 
         check = GlobalSettings.UserOptions.CheckPrintingRemovedControls
 
-        GlobalSettings.Registry.SaveSettingPriorityDB("CheckPrintingRemovedControls", clDatabase.Registry.Priority.System, database)
+        GlobalSettings.Registry.SaveSettingPriorityDB("CheckPrintingRemovedControls", clDatabase.Registry.Priority.Global, database)
 
         GlobalSettings.UserOptions.CheckPrintingRemovedControls = check
     End Sub
@@ -511,13 +511,13 @@ Partial Public Class DatabaseUpgrade
             Dim mystring As String = "I hereby authorize and request the return of my funds on the Caldenex Prestige Prepaid Mastercard and confirm receipt of the Cardholder Agreement.  I understand the Card is active and there may be fees associated with the use of the Card. Those fees are listed in the Cardholder Agreement. I further understand that I may choose not to use the card and can request a check be mailed to me in accordance with the terms set forth in the Cardholder Agreement." & vbCrLf & vbCrLf &
                 "There is no purchase price for the prepaid Card. This Card is active and ready for use.  No fee was charged for activating the Card. By accepting and using this card, I acknowledge that I authorized and requested the return of my funds on this Caldenex Prestige Prepaid Mastercard. I further understand that I may choose not to use the card and can request a check be mailed to me in accordance with the terms set forth in this Cardholder Agreement."
 
-            GlobalSettings.Registry.SaveSettingPriorityDB("CaldenexReleaseVerbiage", clDatabase.Registry.Priority.System, database)
+            GlobalSettings.Registry.SaveSettingPriorityDB("CaldenexReleaseVerbiage", clDatabase.Registry.Priority.Global, database)
 
             GlobalSettings.UserOptions.CaldenexReleaseVerbiage = mystring
         Else
             Dim mystring As String = "I understand and agree that I have received my funds on a Prepaid Debit Card and have also received the Cardholder Agreement containing the terms of use for the Prepaid Debit Card. I understand that use of this Card constitutes acceptance of all the terms and conditions set forth in the Cardholder Agreement and that I can immediately remove my funds from the Prepaid Debit Card without charge as written in the Cardholder Agreement."
 
-            GlobalSettings.Registry.SaveSettingPriorityDB("ReleaseVerbiage", clDatabase.Registry.Priority.System, database)
+            GlobalSettings.Registry.SaveSettingPriorityDB("ReleaseVerbiage", clDatabase.Registry.Priority.Global, database)
 
             GlobalSettings.UserOptions.ReleaseVerbiage = mystring
         End If

@@ -152,7 +152,7 @@ Partial Public Class DatabaseUpgrade
             ' A failure here is logged and stored in user options instead of being thrown, so the
             ' rest of the upgrade still runs. The ALTER fails when existing Accounts rows already
             ' repeat the five-column key.
-            Dim database1 As Database = New Database(DataProviderType.SQLClient, GlobalSettings.StationConfig.Item(GlobalSettings.Site.DBName))
+            Dim database1 As Database = New Database(DataProviderType.SQLSERVER, GlobalSettings.StationConfig.DBConnectString(GlobalSettings.Site.DBName))
             Dim SQL As String = String.Empty
             SQL = "IF NOT EXISTS(SELECT * FROM INFORMATION_SCHEMA.TABLE_CONSTRAINTS WHERE CONSTRAINT_NAME = 'UQ_Accounts_EntityID_AccountNumber_SubAccountKey_Type_BankAccountID')
                 BEGIN
@@ -254,11 +254,11 @@ Partial Public Class DatabaseUpgrade
 
         While ContinueQuerying
 
-            TransactionList.DBFindV2(True, clDatabase.TransactionList.DBFindEnum.AllChecksWithNullPrintDate, Nothing, Nothing, Nothing, RecordLimit)
+            TransactionList.DBFindV2(True, libLockdown.TransactionList.DBFindEnum.AllChecksWithNullPrintDate, Nothing, Nothing, Nothing, RecordLimit)
             Dim TransacionIDList As String = TransactionList.BuildTransactionIDList
             If TransactionList.Count < RecordLimit Then ContinueQuerying = False
             Dim TransactionDetailList As New TransactionDetailList
-            TransactionDetailList.DBFind(True, clDatabase.TransactionDetailList.DBFindEnum.ByTransactionIDList, TransacionIDList)
+            TransactionDetailList.DBFind(True, libLockdown.TransactionDetailList.DBFindEnum.ByTransactionIDList, TransacionIDList)
             For Each oTransaction As Transaction In TransactionList
                 Dim oTransactionDetail As TransactionDetail = TransactionDetailList.Find(TransactionDetailList.FindEnum.ByTransactionID, oTransaction.TransactionID)
                 ' A detail created here gets the same print date rule as the bulk update above.
@@ -401,7 +401,7 @@ Partial Public Class DatabaseUpgrade
     End Sub
 
     Public Sub UpgradeVersion892Data(ByVal Database As Database)
-        GlobalSettings.Registry.SaveSettingPriorityDB("FileTransferLast", Registry.Priority.Low_300, Database)
+        GlobalSettings.Registry.SaveSettingPriorityDB("FileTransferLast", Registry.Priority.Facility, Database)
     End Sub
 
 #End Region

@@ -21,202 +21,202 @@ Partial Public Class DatabaseUpgrade
         ' Runs as the first internal user and, below, the first active facility. At least one of
         ' each must exist for Item(0) to return a row.
         User.DBFind(UserList.DBFindEnum.InternalUsers)
-        CurrentUser = User.Item(0)
+        GlobalSettings.CurrentUser = User.Item(0)
         Dim Facility As New FacilityList
         Facility.DBFind(FacilityList.DBFindEnum.AllActive)
-        CurrentFacility = Facility.Item(0)
+        GlobalSettings.CurrentFacility = Facility.Item(0)
         ' Kept so the application's registry can be put back once the migration finishes.
         Dim KeepReg As Registry = GlobalSettings.Registry
         ' A registry bound to the upgrade database, this station and the chosen facility and user,
         ' so the settings below are written to the database table in that context.
-        GlobalSettings.Registry = New Registry(Database, ApplicationID.NotSet, Facility.Item(0).FacilityID, Station.StationID, User.Item(0).UserID)
+        GlobalSettings.Registry = New Registry(Database, ApplicationID.NotSet, Facility.Item(0).FacilityID, GlobalSettings.Station.StationID, User.Item(0).UserID)
         Dim v As Object
         'transfer registry settings to new table and delete from ini file
-        v = UserOptions.LastResidentImport
+        v = GlobalSettings.UserOptions.LastResidentImport
         ' Each setting is read into v before its priority changes and written back after, so its
         ' current value is carried over under the new priority. Keep that read, change, write
         ' order for every key.
-        Registry.SaveSettingPriorityDB(RegKey.LastResidentImport, Registry.Priority.Absolute, Database)
-        UserOptions.LastResidentImport = CDate(v)
-        v = UserOptions.LastDSIImport
-        Registry.SaveSettingPriorityDB(RegKey.LastDSIImport, Registry.Priority.Absolute, Database)
-        UserOptions.LastDSIImport = CDate(v)
-        v = UserOptions.QuickBooksInterfaceEntitySetID
-        Registry.SaveSettingPriorityDB(RegKey.QuickBooksInterfaceEntitySetID, Registry.Priority.Absolute, Database)
-        UserOptions.QuickBooksInterfaceEntitySetID = CInt(v)
-        v = UserOptions.LastBackupDate
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.LastResidentImport, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.LastResidentImport = CDate(v)
+        v = GlobalSettings.UserOptions.LastDSIImport
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.LastDSIImport, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.LastDSIImport = CDate(v)
+        v = GlobalSettings.UserOptions.QuickBooksInterfaceEntitySetID
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.QuickBooksInterfaceEntitySetID, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.QuickBooksInterfaceEntitySetID = CInt(v)
+        v = GlobalSettings.UserOptions.LastBackupDate
         ' This one, FileTransferLast and LastTransferHistoryCleanup go to Machine priority. The
         ' scanner settings go to User and the rest go to Absolute.
-        Registry.SaveSettingPriorityDB(RegKey.LastBackupDateSingle, Registry.Priority.Machine, Database)
-        UserOptions.LastBackupDate = CDate(v)
-        v = UserOptions.LastCalbemexExport
-        Registry.SaveSettingPriorityDB(RegKey.LastCalbemexExport, Registry.Priority.Absolute, Database)
-        UserOptions.LastCalbemexExport = CDate(v)
-        v = UserOptions.LastATMDepositExport
-        Registry.SaveSettingPriorityDB(RegKey.LastATMDepositExport, Registry.Priority.Absolute, Database)
-        UserOptions.LastATMDepositExport = CDate(v)
-        v = UserOptions.LastAtmFeeReport
-        Registry.SaveSettingPriorityDB(RegKey.LastAtmFeeReport, Registry.Priority.Absolute, Database)
-        UserOptions.LastAtmFeeReport = CDate(v)
-        v = UserOptions.LastAtmFeeReportElectionInProgress
-        Registry.SaveSettingPriorityDB(RegKey.LastAtmFeeReportElectionInProgress, Registry.Priority.Absolute, Database)
-        UserOptions.LastAtmFeeReportElectionInProgress = CBool(v)
-        v = UserOptions.LastAtmFeeReportElectionClose
-        Registry.SaveSettingPriorityDB(RegKey.LastAtmFeeReportElectionClose, Registry.Priority.Absolute, Database)
-        UserOptions.LastAtmFeeReportElectionClose = CDate(v)
-        v = UserOptions.LastAtmFeeReportElected
-        Registry.SaveSettingPriorityDB(RegKey.LastAtmFeeReportElected, Registry.Priority.Absolute, Database)
-        UserOptions.LastAtmFeeReportElected = CLng(v)
-        v = UserOptions.AutoOrderPostingElectionInProgress
-        Registry.SaveSettingPriorityDB(RegKey.AutoOrderPostingElectionInProgress, Registry.Priority.Absolute, Database)
-        UserOptions.AutoOrderPostingElectionInProgress = CBool(v)
-        v = UserOptions.AutoOrderPostingDate
-        Registry.SaveSettingPriorityDB(RegKey.AutoOrderPostingDate, Registry.Priority.Absolute, Database)
-        UserOptions.AutoOrderPostingDate = CDate(v)
-        v = UserOptions.AutoOrderPostingElectionClose
-        Registry.SaveSettingPriorityDB(RegKey.AutoOrderPostingElectionClose, Registry.Priority.Absolute, Database)
-        UserOptions.AutoOrderPostingElectionClose = CDate(v)
-        v = UserOptions.AutoOrderPostingElected
-        Registry.SaveSettingPriorityDB(RegKey.AutoOrderPostingElected, Registry.Priority.Absolute, Database)
-        UserOptions.AutoOrderPostingElected = CLng(v)
-        v = UserOptions.AutoOrderPostingAnnouncementEnd
-        Registry.SaveSettingPriorityDB(RegKey.AutoOrderPostingAnnouncementEnd, Registry.Priority.Absolute, Database)
-        UserOptions.AutoOrderPostingAnnouncementEnd = CDate(v)
-        v = UserOptions.FileTransferLast
-        Registry.SaveSettingPriorityDB(RegKey.FileTransferLast, Registry.Priority.Machine, Database)
-        UserOptions.FileTransferLast = CDate(v)
-        v = UserOptions.ScannerBaud
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.LastBackupDateSingle, Registry.Priority.Station, Database)
+        GlobalSettings.UserOptions.LastBackupDate = CDate(v)
+        v = GlobalSettings.UserOptions.LastCalbemexExport
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.LastCalbemexExport, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.LastCalbemexExport = CDate(v)
+        v = GlobalSettings.UserOptions.LastATMDepositExport
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.LastATMDepositExport, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.LastATMDepositExport = CDate(v)
+        v = GlobalSettings.UserOptions.LastAtmFeeReport
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.LastAtmFeeReport, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.LastAtmFeeReport = CDate(v)
+        v = GlobalSettings.UserOptions.LastAtmFeeReportElectionInProgress
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.LastAtmFeeReportElectionInProgress, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.LastAtmFeeReportElectionInProgress = CBool(v)
+        v = GlobalSettings.UserOptions.LastAtmFeeReportElectionClose
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.LastAtmFeeReportElectionClose, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.LastAtmFeeReportElectionClose = CDate(v)
+        v = GlobalSettings.UserOptions.LastAtmFeeReportElected
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.LastAtmFeeReportElected, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.LastAtmFeeReportElected = CLng(v)
+        v = GlobalSettings.UserOptions.AutoOrderPostingElectionInProgress
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.AutoOrderPostingElectionInProgress, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.AutoOrderPostingElectionInProgress = CBool(v)
+        v = GlobalSettings.UserOptions.AutoOrderPostingDate
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.AutoOrderPostingDate, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.AutoOrderPostingDate = CDate(v)
+        v = GlobalSettings.UserOptions.AutoOrderPostingElectionClose
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.AutoOrderPostingElectionClose, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.AutoOrderPostingElectionClose = CDate(v)
+        v = GlobalSettings.UserOptions.AutoOrderPostingElected
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.AutoOrderPostingElected, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.AutoOrderPostingElected = CLng(v)
+        v = GlobalSettings.UserOptions.AutoOrderPostingAnnouncementEnd
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.AutoOrderPostingAnnouncementEnd, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.AutoOrderPostingAnnouncementEnd = CDate(v)
+        v = GlobalSettings.UserOptions.FileTransferLast
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.FileTransferLast, Registry.Priority.Station, Database)
+        GlobalSettings.UserOptions.FileTransferLast = CDate(v)
+        v = GlobalSettings.UserOptions.ScannerBaud
         ' Scanner settings are kept per user.
-        Registry.SaveSettingPriorityDB(RegKey.ScannerBaud, Registry.Priority.User, Database)
-        UserOptions.ScannerBaud = CInt(v)
-        v = UserOptions.ScannerBarcodePort
-        Registry.SaveSettingPriorityDB(RegKey.ScannerBarcodePort, Registry.Priority.User, Database)
-        UserOptions.ScannerBarcodePort = CInt(v)
-        v = UserOptions.ScannerDataBits
-        Registry.SaveSettingPriorityDB(RegKey.ScannerDataBits, Registry.Priority.User, Database)
-        UserOptions.ScannerDataBits = CInt(v)
-        v = UserOptions.ScannerModel
-        Registry.SaveSettingPriorityDB(RegKey.ScannerModel, Registry.Priority.User, Database)
-        UserOptions.ScannerModel = CInt(v)
-        v = UserOptions.ScannerParity
-        Registry.SaveSettingPriorityDB(RegKey.ScannerParity, Registry.Priority.User, Database)
-        UserOptions.ScannerParity = CInt(v)
-        v = UserOptions.ScannerStopBits
-        Registry.SaveSettingPriorityDB(RegKey.ScannerStopBits, Registry.Priority.User, Database)
-        UserOptions.ScannerStopBits = CInt(v)
-        v = UserOptions.ScannerTimeout
-        Registry.SaveSettingPriorityDB(RegKey.ScannerTimeout, Registry.Priority.User, Database)
-        UserOptions.ScannerTimeout = CInt(v)
-        v = UserOptions.ScannerWriteOperationsLog
-        Registry.SaveSettingPriorityDB(RegKey.ScannerWriteOperationsLog, Registry.Priority.User, Database)
-        UserOptions.ScannerWriteOperationsLog = CInt(v)
-        v = UserOptions.ScannerPort
-        Registry.SaveSettingPriorityDB(RegKey.ScannerPort, Registry.Priority.User, Database)
-        UserOptions.ScannerPort = CInt(v)
-        v = UserOptions.ScannerConfigured
-        Registry.SaveSettingPriorityDB(RegKey.ScannerConfigured, Registry.Priority.User, Database)
-        UserOptions.ScannerConfigured = CBool(v)
-        v = UserOptions.ScanSelectStacker
-        Registry.SaveSettingPriorityDB(RegKey.ScanSelectStacker, Registry.Priority.User, Database)
-        UserOptions.ScanSelectStacker = CBool(v)
-        v = UserOptions.ScannerHasTransportPrinter
-        Registry.SaveSettingPriorityDB(RegKey.ScannerHasTransportPrinter, Registry.Priority.User, Database)
-        UserOptions.ScannerHasTransportPrinter = CInt(v)
-        v = UserOptions.ScannerHasBarcodeReader
-        Registry.SaveSettingPriorityDB(RegKey.ScannerHasBarcodeReader, Registry.Priority.User, Database)
-        UserOptions.ScannerHasBarcodeReader = CInt(v)
-        v = UserOptions.ProductCompareQuickDate
-        Registry.SaveSettingPriorityDB(RegKey.ProductCompareQuickDate, Registry.Priority.Absolute, Database)
-        UserOptions.ProductCompareQuickDate = CInt(v)
-        v = UserOptions.ProductCompareProduct1ID
-        Registry.SaveSettingPriorityDB(RegKey.ProductCompareProduct1ID, Registry.Priority.Absolute, Database)
-        UserOptions.ProductCompareProduct1ID = CInt(v)
-        v = UserOptions.ProductCompareProduct2ID
-        Registry.SaveSettingPriorityDB(RegKey.ProductCompareProduct2ID, Registry.Priority.Absolute, Database)
-        UserOptions.ProductCompareProduct2ID = CInt(v)
-        v = UserOptions.ProductCompareProduct3ID
-        Registry.SaveSettingPriorityDB(RegKey.ProductCompareProduct3ID, Registry.Priority.Absolute, Database)
-        UserOptions.ProductCompareProduct3ID = CInt(v)
-        v = UserOptions.LastAtmFeeReportAttempt
-        Registry.SaveSettingPriorityDB(RegKey.LastAtmFeeReportAttempt, Registry.Priority.Absolute, Database)
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.ScannerBaud, Registry.Priority.User, Database)
+        GlobalSettings.UserOptions.ScannerBaud = CInt(v)
+        v = GlobalSettings.UserOptions.ScannerBarcodePort
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.ScannerBarcodePort, Registry.Priority.User, Database)
+        GlobalSettings.UserOptions.ScannerBarcodePort = CInt(v)
+        v = GlobalSettings.UserOptions.ScannerDataBits
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.ScannerDataBits, Registry.Priority.User, Database)
+        GlobalSettings.UserOptions.ScannerDataBits = CInt(v)
+        v = GlobalSettings.UserOptions.ScannerModel
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.ScannerModel, Registry.Priority.User, Database)
+        GlobalSettings.UserOptions.ScannerModel = CInt(v)
+        v = GlobalSettings.UserOptions.ScannerParity
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.ScannerParity, Registry.Priority.User, Database)
+        GlobalSettings.UserOptions.ScannerParity = CInt(v)
+        v = GlobalSettings.UserOptions.ScannerStopBits
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.ScannerStopBits, Registry.Priority.User, Database)
+        GlobalSettings.UserOptions.ScannerStopBits = CInt(v)
+        v = GlobalSettings.UserOptions.ScannerTimeout
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.ScannerTimeout, Registry.Priority.User, Database)
+        GlobalSettings.UserOptions.ScannerTimeout = CInt(v)
+        v = GlobalSettings.UserOptions.ScannerWriteOperationsLog
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.ScannerWriteOperationsLog, Registry.Priority.User, Database)
+        GlobalSettings.UserOptions.ScannerWriteOperationsLog = CInt(v)
+        v = GlobalSettings.UserOptions.ScannerPort
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.ScannerPort, Registry.Priority.User, Database)
+        GlobalSettings.UserOptions.ScannerPort = CInt(v)
+        v = GlobalSettings.UserOptions.ScannerConfigured
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.ScannerConfigured, Registry.Priority.User, Database)
+        GlobalSettings.UserOptions.ScannerConfigured = CBool(v)
+        v = GlobalSettings.UserOptions.ScanSelectStacker
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.ScanSelectStacker, Registry.Priority.User, Database)
+        GlobalSettings.UserOptions.ScanSelectStacker = CBool(v)
+        v = GlobalSettings.UserOptions.ScannerHasTransportPrinter
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.ScannerHasTransportPrinter, Registry.Priority.User, Database)
+        GlobalSettings.UserOptions.ScannerHasTransportPrinter = CInt(v)
+        v = GlobalSettings.UserOptions.ScannerHasBarcodeReader
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.ScannerHasBarcodeReader, Registry.Priority.User, Database)
+        GlobalSettings.UserOptions.ScannerHasBarcodeReader = CInt(v)
+        v = GlobalSettings.UserOptions.ProductCompareQuickDate
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.ProductCompareQuickDate, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.ProductCompareQuickDate = CInt(v)
+        v = GlobalSettings.UserOptions.ProductCompareProduct1ID
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.ProductCompareProduct1ID, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.ProductCompareProduct1ID = CInt(v)
+        v = GlobalSettings.UserOptions.ProductCompareProduct2ID
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.ProductCompareProduct2ID, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.ProductCompareProduct2ID = CInt(v)
+        v = GlobalSettings.UserOptions.ProductCompareProduct3ID
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.ProductCompareProduct3ID, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.ProductCompareProduct3ID = CInt(v)
+        v = GlobalSettings.UserOptions.LastAtmFeeReportAttempt
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.LastAtmFeeReportAttempt, Registry.Priority.Global, Database)
         ' Stored as an integer and cast back to the AtmFeeReporting enum.
-        UserOptions.LastAtmFeeReportAttempt = CType(CInt(v), UserOptions.AtmFeeReporting)
-        v = UserOptions.LastAtmFeeReportAttemptTime
-        Registry.SaveSettingPriorityDB(RegKey.LastAtmFeeReportAttemptTime, Registry.Priority.Absolute, Database)
-        UserOptions.LastAtmFeeReportAttemptTime = CDate(v)
-        v = UserOptions.UCInvoicePrintingInvoiceChk
-        Registry.SaveSettingPriorityDB(RegKey.UCInvoicePrintingInvoiceChk, Registry.Priority.Absolute, Database)
-        UserOptions.UCInvoicePrintingInvoiceChk = CBool(v)
-        v = UserOptions.UCInvoicePrintingResidentListChk
-        Registry.SaveSettingPriorityDB(RegKey.UCInvoicePrintingResidentListChk, Registry.Priority.Absolute, Database)
-        UserOptions.UCInvoicePrintingResidentListChk = CBool(v)
-        v = UserOptions.UCInvoicePrintingResidentHousingChk
-        Registry.SaveSettingPriorityDB(RegKey.UCInvoicePrintingResidentHousingChk, Registry.Priority.Absolute, Database)
-        UserOptions.UCInvoicePrintingResidentHousingChk = CBool(v)
-        v = UserOptions.UCInvoicePrintingResidentDetailsChk
-        Registry.SaveSettingPriorityDB(RegKey.UCInvoicePrintingResidentDetailsChk, Registry.Priority.Absolute, Database)
-        UserOptions.UCInvoicePrintingResidentDetailsChk = CBool(v)
-        v = UserOptions.UCInvoiceProductListChk
-        Registry.SaveSettingPriorityDB(RegKey.UCInvoiceProductListChk, Registry.Priority.Absolute, Database)
-        UserOptions.UCInvoiceProductListChk = CBool(v)
-        v = UserOptions.UCInvoiceGroupSalesChk
-        Registry.SaveSettingPriorityDB(RegKey.UCInvoiceGroupSalesChk, Registry.Priority.Absolute, Database)
-        UserOptions.UCInvoiceGroupSalesChk = CBool(v)
-        v = UserOptions.UCInvoiceResidentReceiptsChk
-        Registry.SaveSettingPriorityDB(RegKey.UCInvoiceResidentReceiptsChk, Registry.Priority.Absolute, Database)
-        UserOptions.UCInvoiceResidentReceiptsChk = CBool(v)
-        v = UserOptions.UCInvoiceCreditInvoicesChk
-        Registry.SaveSettingPriorityDB(RegKey.UCInvoiceCreditInvoicesChk, Registry.Priority.Absolute, Database)
-        UserOptions.UCInvoiceCreditInvoicesChk = CBool(v)
-        v = UserOptions.UCInvoiceSpecialProductSalesChk
-        Registry.SaveSettingPriorityDB(RegKey.UCInvoiceSpecialProductSalesChk, Registry.Priority.Absolute, Database)
-        UserOptions.UCInvoiceSpecialProductSalesChk = CBool(v)
-        v = UserOptions.MenuPaperSize
-        Registry.SaveSettingPriorityDB(RegKey.MenuPaperSize, Registry.Priority.Absolute, Database)
-        UserOptions.MenuPaperSize = CInt(v)
-        v = UserOptions.MenuPaperOrientation
-        Registry.SaveSettingPriorityDB(RegKey.MenuPaperOrientation, Registry.Priority.Absolute, Database)
-        UserOptions.MenuPaperOrientation = CInt(v)
-        v = UserOptions.MenuPrintSize
-        Registry.SaveSettingPriorityDB(RegKey.MenuPrintSize, Registry.Priority.Absolute, Database)
-        UserOptions.MenuPrintSize = CInt(v)
-        v = UserOptions.MenuPrintColumns
-        Registry.SaveSettingPriorityDB(RegKey.MenuPrintColumns, Registry.Priority.Absolute, Database)
-        UserOptions.MenuPrintColumns = CInt(v)
-        v = UserOptions.MenuShowCategories
-        Registry.SaveSettingPriorityDB(RegKey.MenuShowCategories, Registry.Priority.Absolute, Database)
-        UserOptions.MenuShowCategories = CBool(v)
-        v = UserOptions.MenuShowPageHeader
-        Registry.SaveSettingPriorityDB(RegKey.MenuShowPageHeader, Registry.Priority.Absolute, Database)
-        UserOptions.MenuShowPageHeader = CBool(v)
-        v = UserOptions.MenuEndNotes
-        Registry.SaveSettingPriorityDB(RegKey.MenuEndNotes, Registry.Priority.Absolute, Database)
-        UserOptions.MenuEndNotes = CStr(v)
-        v = UserOptions.MenuBoldEndNotes
-        Registry.SaveSettingPriorityDB(RegKey.MenuBoldEndNotes, Registry.Priority.Absolute, Database)
-        UserOptions.MenuBoldEndNotes = CStr(v)
-        v = UserOptions.MenuShowShortDescriptions
-        Registry.SaveSettingPriorityDB(RegKey.MenuShowShortDescriptions, Registry.Priority.Absolute, Database)
-        UserOptions.MenuShowShortDescriptions = CBool(v)
-        v = UserOptions.PONumberLast
-        Registry.SaveSettingPriorityDB(RegKey.PONumberLast, Registry.Priority.Absolute, Database)
-        UserOptions.PONumberLast = CInt(v)
-        v = UserOptions.LastTransferHistoryCleanup
-        Registry.SaveSettingPriorityDB(RegKey.LastTransferHistoryCleanup, Registry.Priority.Machine, Database)
-        UserOptions.LastTransferHistoryCleanup = CDate(v)
-        v = UserOptions.CustomerInvoiceNumberLast
-        Registry.SaveSettingPriorityDB(RegKey.CustomerInvoiceNumberLast, Registry.Priority.Absolute, Database)
-        UserOptions.CustomerInvoiceNumberLast = CInt(v)
-        v = UserOptions.InvAdjustNumberLast
-        Registry.SaveSettingPriorityDB(RegKey.InvAdjustNumberLast, Registry.Priority.Absolute, Database)
-        UserOptions.InvAdjustNumberLast = CInt(v)
-        v = UserOptions.CommissionRatePercent
-        Registry.SaveSettingPriorityDB(RegKey.CommissionRatePercent, Registry.Priority.Absolute, Database)
-        UserOptions.CommissionRatePercent = CDbl(v)
+        GlobalSettings.UserOptions.LastAtmFeeReportAttempt = CType(CInt(v), UserOptions.AtmFeeReporting)
+        v = GlobalSettings.UserOptions.LastAtmFeeReportAttemptTime
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.LastAtmFeeReportAttemptTime, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.LastAtmFeeReportAttemptTime = CDate(v)
+        v = GlobalSettings.UserOptions.UCInvoicePrintingInvoiceChk
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.UCInvoicePrintingInvoiceChk, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.UCInvoicePrintingInvoiceChk = CBool(v)
+        v = GlobalSettings.UserOptions.UCInvoicePrintingResidentListChk
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.UCInvoicePrintingResidentListChk, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.UCInvoicePrintingResidentListChk = CBool(v)
+        v = GlobalSettings.UserOptions.UCInvoicePrintingResidentHousingChk
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.UCInvoicePrintingResidentHousingChk, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.UCInvoicePrintingResidentHousingChk = CBool(v)
+        v = GlobalSettings.UserOptions.UCInvoicePrintingResidentDetailsChk
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.UCInvoicePrintingResidentDetailsChk, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.UCInvoicePrintingResidentDetailsChk = CBool(v)
+        v = GlobalSettings.UserOptions.UCInvoiceProductListChk
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.UCInvoiceProductListChk, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.UCInvoiceProductListChk = CBool(v)
+        v = GlobalSettings.UserOptions.UCInvoiceGroupSalesChk
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.UCInvoiceGroupSalesChk, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.UCInvoiceGroupSalesChk = CBool(v)
+        v = GlobalSettings.UserOptions.UCInvoiceResidentReceiptsChk
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.UCInvoiceResidentReceiptsChk, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.UCInvoiceResidentReceiptsChk = CBool(v)
+        v = GlobalSettings.UserOptions.UCInvoiceCreditInvoicesChk
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.UCInvoiceCreditInvoicesChk, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.UCInvoiceCreditInvoicesChk = CBool(v)
+        v = GlobalSettings.UserOptions.UCInvoiceSpecialProductSalesChk
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.UCInvoiceSpecialProductSalesChk, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.UCInvoiceSpecialProductSalesChk = CBool(v)
+        v = GlobalSettings.UserOptions.MenuPaperSize
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.MenuPaperSize, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.MenuPaperSize = CInt(v)
+        v = GlobalSettings.UserOptions.MenuPaperOrientation
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.MenuPaperOrientation, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.MenuPaperOrientation = CInt(v)
+        v = GlobalSettings.UserOptions.MenuPrintSize
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.MenuPrintSize, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.MenuPrintSize = CInt(v)
+        v = GlobalSettings.UserOptions.MenuPrintColumns
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.MenuPrintColumns, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.MenuPrintColumns = CInt(v)
+        v = GlobalSettings.UserOptions.MenuShowCategories
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.MenuShowCategories, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.MenuShowCategories = CBool(v)
+        v = GlobalSettings.UserOptions.MenuShowPageHeader
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.MenuShowPageHeader, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.MenuShowPageHeader = CBool(v)
+        v = GlobalSettings.UserOptions.MenuEndNotes
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.MenuEndNotes, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.MenuEndNotes = CStr(v)
+        v = GlobalSettings.UserOptions.MenuBoldEndNotes
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.MenuBoldEndNotes, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.MenuBoldEndNotes = CStr(v)
+        v = GlobalSettings.UserOptions.MenuShowShortDescriptions
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.MenuShowShortDescriptions, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.MenuShowShortDescriptions = CBool(v)
+        v = GlobalSettings.UserOptions.PONumberLast
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.PONumberLast, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.PONumberLast = CInt(v)
+        v = GlobalSettings.UserOptions.LastTransferHistoryCleanup
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.LastTransferHistoryCleanup, Registry.Priority.Station, Database)
+        GlobalSettings.UserOptions.LastTransferHistoryCleanup = CDate(v)
+        v = GlobalSettings.UserOptions.CustomerInvoiceNumberLast
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.CustomerInvoiceNumberLast, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.CustomerInvoiceNumberLast = CInt(v)
+        v = GlobalSettings.UserOptions.InvAdjustNumberLast
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.InvAdjustNumberLast, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.InvAdjustNumberLast = CInt(v)
+        v = GlobalSettings.UserOptions.CommissionRatePercent
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.CommissionRatePercent, Registry.Priority.Global, Database)
+        GlobalSettings.UserOptions.CommissionRatePercent = CDbl(v)
         ' Clears the upgrade identity and restores the saved registry so later code does not run
         ' under them.
-        CurrentUser = Nothing
-        CurrentFacility = Nothing
+        GlobalSettings.CurrentUser = Nothing
+        GlobalSettings.CurrentFacility = Nothing
         GlobalSettings.Registry = KeepReg
     End Sub
 
@@ -233,7 +233,7 @@ Partial Public Class DatabaseUpgrade
         Dim User As New UserList
         ' Same precondition as the 195 step: at least one internal user must exist.
         User.DBFind(UserList.DBFindEnum.InternalUsers)
-        CurrentUser = User.Item(0)
+        GlobalSettings.CurrentUser = User.Item(0)
         'set ledger accounts having 0 bank account ID with reference to trust bank account
 
 
@@ -266,10 +266,10 @@ Partial Public Class DatabaseUpgrade
         Dim SQL As String
         ' These fixed account numbers are pointed at the trust bank account whatever they held
         ' before, including any value the loop above just set.
-        SQL = "UPDATE Accounts SET BankAccountID = " & BankAccountTrustFund.BankAccountID & " WHERE AccountNumber IN (" & "1025, 1100, 2000, 2100, 4125, 4101, 4200, 4301, 4350, 4360, 4600, 4601, 4602, 4603, " & "4604, 4605, 5125, 5101, 5200, 5300, 5301, 5302, 5360, 5600, 5601, 5602, 5603, 5605, 9000, 1000, 1050, 5100, 4100)"
+        SQL = "UPDATE Accounts SET BankAccountID = " & GlobalSettings.BankAccountTrustFund.BankAccountID & " WHERE AccountNumber IN (" & "1025, 1100, 2000, 2100, 4125, 4101, 4200, 4301, 4350, 4360, 4600, 4601, 4602, 4603, " & "4604, 4605, 5125, 5101, 5200, 5300, 5301, 5302, 5360, 5600, 5601, 5602, 5603, 5605, 9000, 1000, 1050, 5100, 4100)"
         Database.SQLNonQueryNoTimeout(SQL)
         ' Every entity in group 4 is likewise tied to the trust bank account.
-        SQL = "UPDATE Entities SET BankAccountID = " & BankAccountTrustFund.BankAccountID & " WHERE EntityGroup = 4"
+        SQL = "UPDATE Entities SET BankAccountID = " & GlobalSettings.BankAccountTrustFund.BankAccountID & " WHERE EntityGroup = 4"
         Database.SQLNonQueryNoTimeout(SQL)
         'set card readers having 0 bank account id with reference to trust bank account
         Dim CashDrawerList As New CashDrawerList
@@ -277,12 +277,12 @@ Partial Public Class DatabaseUpgrade
         For Each Drawer In CashDrawerList
             ' Drawers that already have a bank account keep it; only 0 is treated as unassigned.
             If Drawer.BankAccountID = 0 Then
-                Drawer.BankAccountID = BankAccountTrustFund.BankAccountID
+                Drawer.BankAccountID = GlobalSettings.BankAccountTrustFund.BankAccountID
                 Drawer.DBUpdate()
             End If
         Next
         ' Only the user was set in this step, so only the user is cleared.
-        CurrentUser = Nothing
+        GlobalSettings.CurrentUser = Nothing
     End Sub
 
 
@@ -291,21 +291,21 @@ Partial Public Class DatabaseUpgrade
         Dim User As New UserList
         User.DBFind(UserList.DBFindEnum.InternalUsers)
         ' Same preconditions as the 195 step: at least one internal user and one active facility.
-        CurrentUser = User.Item(0)
+        GlobalSettings.CurrentUser = User.Item(0)
         Dim Facility As New FacilityList
         Facility.DBFind(FacilityList.DBFindEnum.AllActive)
-        CurrentFacility = Facility.Item(0)
+        GlobalSettings.CurrentFacility = Facility.Item(0)
         Dim KeepReg As Registry = GlobalSettings.Registry
-        GlobalSettings.Registry = New Registry(Database, ApplicationID.NotSet, Facility.Item(0).FacilityID, Station.StationID, User.Item(0).UserID)
+        GlobalSettings.Registry = New Registry(Database, ApplicationID.NotSet, Facility.Item(0).FacilityID, GlobalSettings.Station.StationID, User.Item(0).UserID)
         Dim v As Object
         ' Read by name with a default of "0", so a site that never had the setting migrates as
         ' "0". As in the 195 step, the value is taken before the priority change and saved again
         ' after it.
-        v = Registry.GetSettingDBSafe("AddNumberSite", "0", Database) 'moved to absolute
-        Registry.SaveSettingPriorityDB(RegKey.AddNumberSite, Registry.Priority.Absolute, Database)
-        Registry.SaveSettingDBSafe("AddNumberSite", CStr(v), CStr(v), Database, False) 'just adds current value
-        CurrentUser = Nothing
-        CurrentFacility = Nothing
+        v = GlobalSettings.Registry.GetSettingDBSafe("AddNumberSite", "0", Database) 'moved to absolute
+        GlobalSettings.Registry.SaveSettingPriorityDB(RegKey.AddNumberSite, Registry.Priority.Global, Database)
+        GlobalSettings.Registry.SaveSettingDBSafe("AddNumberSite", CStr(v), CStr(v), Database, False) 'just adds current value
+        GlobalSettings.CurrentUser = Nothing
+        GlobalSettings.CurrentFacility = Nothing
         GlobalSettings.Registry = KeepReg
     End Sub
 

@@ -83,7 +83,7 @@ Public Class DebitReleaseList
             Case DBFindEnum.ByCardNumber
                 ' The leading "%" with Like makes this a suffix match on the stored encrypted
                 ' value.
-                db.AddSelectParameter("CardNumber", "%" & Encryption.Encrypt(CType(Value, String), "YOUR_ENCRYPTION_KEY"), SearchParameter.ParamTestEnum.Like)
+                db.AddSelectParameter("CardNumber", "%" & Encryption.Encrypt(CType(Value, String), "YOUR_ENCRYPTION_KEY"), SearchParameter.ParamTestEnum.LikeString)
             Case DBFindEnum.ByCardHash
                 db.AddSelectParameter("CardHash", Value)
 
@@ -98,16 +98,16 @@ Public Class DebitReleaseList
                 db.AddSelectParameter("DatePosted", EndDate, SearchParameter.ParamTestEnum.LessThan, SearchParameter.OrderCriteriaEnum.Ascending)
                 db.AddSelectParameter("Transactions.IsVoided", "1")
                 ' The two NotEqual tests drop both WR load and WR unload transactions.
-                ' OrderCriteriaEnum.Ignore keeps them out of the sort.
-                db.AddSelectParameter("Transactions.AddType", Transaction.BillTypeEnum.WRDebitCardLoad, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.Ignore)
-                db.AddSelectParameter("Transactions.AddType", Transaction.BillTypeEnum.WRDebitCardUnload, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.Ignore)
+                ' OrderCriteriaEnum.None keeps them out of the sort.
+                db.AddSelectParameter("Transactions.AddType", Transaction.BillTypeEnum.WRDebitCardLoad, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None)
+                db.AddSelectParameter("Transactions.AddType", Transaction.BillTypeEnum.WRDebitCardUnload, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None)
             Case DBFindEnum.ByDatePostedNoVoidsNoWR
                 db.AddJoinParameter("DebitReleases.TransactionID", "Transactions.TransactionID")
                 db.AddSelectParameter("DatePosted", BeginDate, SearchParameter.ParamTestEnum.GreaterThan)
                 db.AddSelectParameter("DatePosted", EndDate, SearchParameter.ParamTestEnum.LessThan, SearchParameter.OrderCriteriaEnum.Ascending)
                 db.AddSelectParameter("Transactions.IsVoided", "0")
-                db.AddSelectParameter("Transactions.AddType", Transaction.BillTypeEnum.WRDebitCardLoad, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.Ignore)
-                db.AddSelectParameter("Transactions.AddType", Transaction.BillTypeEnum.WRDebitCardUnload, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.Ignore)
+                db.AddSelectParameter("Transactions.AddType", Transaction.BillTypeEnum.WRDebitCardLoad, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None)
+                db.AddSelectParameter("Transactions.AddType", Transaction.BillTypeEnum.WRDebitCardUnload, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None)
             Case DBFindEnum.WRDebitCardLoads
                 db.AddJoinParameter("DebitReleases.TransactionID", "Transactions.TransactionID")
                 db.AddSelectParameter("DatePosted", BeginDate, SearchParameter.ParamTestEnum.GreaterThan)
@@ -166,8 +166,8 @@ Public Class DebitReleaseList
                 ' The two InList tests carry group 1, so they are combined inside that group. The
                 ' VoidACHTransID test stays outside it and still applies.
                 db.AddSelectGroup(1, 0, 1)
-                db.AddSelectParameter("CardHash", Value1, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.Ignore, False, 1)
-                db.AddSelectParameter("ProxyName", Value2, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.Ignore, False, 1)
+                db.AddSelectParameter("CardHash", Value1, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("ProxyName", Value2, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None, False, 1)
         End Select
 
         db.DBSelectQuery(ClearRecords, _ds, oDA)

@@ -294,8 +294,8 @@ Public Class EntityHistoryList
     Public Function DBFind(ByVal type As DBFindEnum, ByVal Value As Object, ByVal UserID As Long, ByVal StartDate As Date, ByVal EndDate As Date)
         Dim db As Database = GlobalSettings.Database
         If UserID > 0 Then db.AddSelectParameter("UserID", UserID)
-        db.AddSelectParameter("DatePosted", EndDate, SearchParameter.ParamTestEnum.LessThanEqual)
-        db.AddSelectParameter("DatePosted", StartDate, SearchParameter.ParamTestEnum.GreaterThanEqual)
+        db.AddSelectParameter("DatePosted", EndDate, SearchParameter.ParamTestEnum.LessThanOrEqual)
+        db.AddSelectParameter("DatePosted", StartDate, SearchParameter.ParamTestEnum.GreaterThanOrEqual)
         DBFind(type, Value)
     End Function
 
@@ -315,19 +315,19 @@ Public Class EntityHistoryList
             Case DBFindEnum.HousingByEntityID
                 db.AddSelectParameter("IsLocationChange", True)
                 db.AddSelectParameter("EntityID", Value)
-                ' ParamTestEnum.None puts no condition on DatePosted; the parameter only orders
+                ' ParamTestEnum.NoTest puts no condition on DatePosted; the parameter only orders
                 ' the results newest first.
-                db.AddSelectParameter("DatePosted", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Desc)
+                db.AddSelectParameter("DatePosted", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Descending)
                 db.DBSelectQuery(True, _ds, da)
             Case DBFindEnum.IDChangesByEntityID
                 db.AddSelectParameter("IsIDChange", True)
                 db.AddSelectParameter("EntityID", Value)
-                db.AddSelectParameter("DatePosted", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Desc)
+                db.AddSelectParameter("DatePosted", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Descending)
                 db.DBSelectQuery(True, _ds, da)
             Case DBFindEnum.PinChangesByEntityID
                 db.AddSelectParameter("IsPinChange", True)
                 db.AddSelectParameter("EntityID", Value)
-                db.AddSelectParameter("DatePosted", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Desc)
+                db.AddSelectParameter("DatePosted", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Descending)
                 db.DBSelectQuery(True, _ds, da)
             Case DBFindEnum.PINChangesActiveResidents
                 ' This search joins to Entities and covers every active resident, not a single
@@ -336,13 +336,13 @@ Public Class EntityHistoryList
                 db.AddSelectParameter("Entities.IsActive", 1)
                 db.AddSelectParameter("Entities.EntityGroup", FinancialEntity.EntityGroupEnum.Resident)
                 db.AddSelectParameter("EntityHistory.IsPinChange", True)
-                db.AddSelectParameter("EntityHistory.DatePosted", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Desc)
+                db.AddSelectParameter("EntityHistory.DatePosted", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Descending)
                 db.DBSelectQuery(True, _ds, da)
         End Select
     End Function
 
     'override counter
-    Default Protected Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
+    Protected Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
         Get
             Return Item(index)
         End Get

@@ -62,27 +62,27 @@ Public Class EntityMessageList
                 ' IDs, such as those New gives to rows added locally.
                 db.AddSelectParameter("EntityMessageID", 0, SearchParameter.ParamTestEnum.GreaterThan, SearchParameter.OrderCriteriaEnum.None, False, 0)
             Case DBFindEnum.ByMessageID
-                db.AddSelectParameter("EntityMessageID", Value, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("EntityMessageID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
             Case DBFindEnum.AllByRecipientID
-                db.AddSelectParameter("RecipientEntityID", Value, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("RecipientEntityID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
             Case DBFindEnum.AllBySenderID
-                db.AddSelectParameter("SenderEntityID", Value, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("SenderEntityID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
             Case DBFindEnum.ApprovedForEntityID
                 ' Group 1 ORs sender and recipient, and group 2 ORs the two approved statuses.
                 ' Both groups are attached to group 0, so a message must match one of the parties
                 ' and one of the approved statuses.
-                db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OR_Group)
-                db.AddSelectParameter("SenderEntityID", Value, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 1)
-                db.AddSelectParameter("RecipientEntityID", Value, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 1)
-                db.AddSelectGroup(2, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OR_Group)
-                db.AddSelectParameter("ReviewStatus", EntityMessage.ReviewStatusType.Approved_Auto, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 2)
-                db.AddSelectParameter("ReviewStatus", EntityMessage.ReviewStatusType.Approved_ByUser, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 2)
+                db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                db.AddSelectParameter("SenderEntityID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("RecipientEntityID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectGroup(2, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                db.AddSelectParameter("ReviewStatus", EntityMessage.ReviewStatusType.Approved_Auto, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 2)
+                db.AddSelectParameter("ReviewStatus", EntityMessage.ReviewStatusType.Approved_ByUser, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 2)
             Case DBFindEnum.AllApprovedUnread
                 ' Only the status group is used here. IsRead is tested at group 0 alongside it.
-                db.AddSelectGroup(2, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OR_Group)
-                db.AddSelectParameter("ReviewStatus", EntityMessage.ReviewStatusType.Approved_Auto, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 2)
-                db.AddSelectParameter("ReviewStatus", EntityMessage.ReviewStatusType.Approved_ByUser, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 2)
-                db.AddSelectParameter("IsRead", 0, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectGroup(2, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                db.AddSelectParameter("ReviewStatus", EntityMessage.ReviewStatusType.Approved_Auto, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 2)
+                db.AddSelectParameter("ReviewStatus", EntityMessage.ReviewStatusType.Approved_ByUser, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 2)
+                db.AddSelectParameter("IsRead", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
         End Select
 
         db.DBSelectQuery(ClearRecords, _ds, da)

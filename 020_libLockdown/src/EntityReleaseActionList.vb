@@ -126,7 +126,7 @@ Public Class EntityReleaseActionList
                 Database.AddSelectParameter("IsProcessed", False, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                 ' With value Nothing and test None, this parameter only sorts by EntityReleaseID
                 ' ascending and does not filter.
-                Database.AddSelectParameter("EntityReleaseID", Nothing, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.ASC, False, 0)
+                Database.AddSelectParameter("EntityReleaseID", Nothing, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
 
             Case Else
                 Throw New Exception("Unhandled Single Parameter DBFind Query")
@@ -322,7 +322,7 @@ Public Class EntityReleaseActionList
 
     End Function
 
-    Default Protected Overloads Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
+    Protected Overloads Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
         Get
             Return Item(index)
         End Get

@@ -138,11 +138,11 @@ Public Class EntitySetAssignmentList
                 ' All is expressed as every ID greater than 0.
                 db.DBSelectQuery(True, _ds, da, "EntitySetAssignmentID", "0", SearchParameter.ParamTestEnum.GreaterThan)
             Case DBFindEnum.ByID
-                db.DBSelectQuery(True, _ds, da, "EntitySetAssignmentID", Value, SearchParameter.ParamTestEnum.Equals)
+                db.DBSelectQuery(True, _ds, da, "EntitySetAssignmentID", Value, SearchParameter.ParamTestEnum.Equal)
             Case DBFindEnum.ByEntitySetID
-                db.DBSelectQuery(True, _ds, da, "EntitySetID", Value, SearchParameter.ParamTestEnum.Equals)
+                db.DBSelectQuery(True, _ds, da, "EntitySetID", Value, SearchParameter.ParamTestEnum.Equal)
             Case DBFindEnum.ByEntityID
-                db.DBSelectQuery(True, _ds, da, "EntityID", Value, SearchParameter.ParamTestEnum.Equals)
+                db.DBSelectQuery(True, _ds, da, "EntityID", Value, SearchParameter.ParamTestEnum.Equal)
         End Select
     End Function
     Protected Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object

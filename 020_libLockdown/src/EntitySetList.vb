@@ -51,7 +51,7 @@ Public Class EntitySetList
 
         Select Case Type
             Case DBFindEnum.ByID
-                db.DBSelectQuery(True, _ds, da, "EntitySetID", Value, SearchParameter.ParamTestEnum.Equals)
+                db.DBSelectQuery(True, _ds, da, "EntitySetID", Value, SearchParameter.ParamTestEnum.Equal)
             Case DBFindEnum.All
                 ' All means every ID greater than 0.
                 db.DBSelectQuery(True, _ds, da, "EntitySetID", "0", SearchParameter.ParamTestEnum.GreaterThan)

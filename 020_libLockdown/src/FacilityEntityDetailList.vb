@@ -65,7 +65,7 @@ Public Class FacilityEntityDetailList
 
         Select Case (type)
             Case DBFindEnum.ByFacilityEntityDetailID
-                db.DBSelectQuery(True, _ds, da, "FacilityEntityDetailID", Value, ParamTestEnum.ParamNumeric)
+                db.DBSelectQuery(True, _ds, da, "FacilityEntityDetailID", Value, ParamTestEnum.Equal)
         End Select
     End Function
 
@@ -169,7 +169,7 @@ Public Class FacilityEntityDetailList
         End If
     End Sub
 
-    Default Protected Overrides ReadOnly Property ChildItem(index As Integer) As Object
+    Protected Overrides ReadOnly Property ChildItem(index As Integer) As Object
         Get
             Return Item(index)
         End Get

@@ -78,27 +78,27 @@ Public Class FacilityList
                 ' joins that query's criteria.
                 db.AddSelectParameter(" AllowedUserID=0 OR AllowedUserID = " & Globals.GlobalSettings.CurrentUser.UserID & " OR AllowedUserID IN " &
                                       "(SELECT GroupID FROM UserGroupAssignments WHERE UserID = " & Globals.GlobalSettings.CurrentUser.UserID.ToString & ") ",
-                                      0, ParamTestEnum.ParamOther)
+                                      0, ParamTestEnum.Passthrough)
             End If
         End If
 
         Select Case (type)
             Case DBFindEnum.ByFacilityID
-                db.DBSelectQuery(True, _ds, da, "FacilityID", Value, ParamTestEnum.ParamNumeric)
+                db.DBSelectQuery(True, _ds, da, "FacilityID", Value, ParamTestEnum.Equal)
             Case DBFindEnum.All
                 ' Matches every stored row whose FacilityID is above zero.
-                db.DBSelectQuery(True, _ds, da, "FacilityID", "0", ParamTestEnum.ParamGreaterThan)
+                db.DBSelectQuery(True, _ds, da, "FacilityID", "0", ParamTestEnum.GreaterThan)
             Case DBFindEnum.AllActive
                 ' Adds only the sort order by name for the active-facility query.
-                db.AddSelectParameter("Name", 0, ParamTestEnum.ParamText, OrderCriteriaEnum.Ascending)
-                db.DBSelectQuery(True, _ds, da, "IsActive", "1", ParamTestEnum.ParamNumeric)
+                db.AddSelectParameter("Name", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Ascending)
+                db.DBSelectQuery(True, _ds, da, "IsActive", "1", ParamTestEnum.Equal)
             Case DBFindEnum.ByName
-                db.AddSelectParameter("Name", Value, ParamTestEnum.ParamNumeric, OrderCriteriaEnum.Ascending)
+                db.AddSelectParameter("Name", Value, ParamTestEnum.Equal, OrderCriteriaEnum.Ascending)
                 ' The criterion comes from the parameter added just above, so no column is passed
                 ' here.
                 db.DBSelectQuery(True, _ds, da)
             Case DBFindEnum.ByFacilityCode
-                db.AddSelectParameter("FacilityCode", Value, ParamTestEnum.ParamNumeric)
+                db.AddSelectParameter("FacilityCode", Value, ParamTestEnum.Equal)
                 db.DBSelectQuery(True, _ds, da)
         End Select
     End Function
@@ -208,7 +208,7 @@ Public Class FacilityList
         End If
     End Sub
 
-    Default Protected Overrides ReadOnly Property ChildItem(index As Integer) As Object
+    Protected Overrides ReadOnly Property ChildItem(index As Integer) As Object
         Get
             Return Item(index)
         End Get

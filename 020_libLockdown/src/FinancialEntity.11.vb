@@ -616,7 +616,7 @@ InvoiceHandheldOrders(Database, IsOnsite, "", "", BankAccount, CustomerSiteID)
     End Function
 
 
-    Public Function Invoice( _
+    Public Overloads Function Invoice( _
     ByVal Database As clDatabase.Database, _
     ByVal Comment As String, _
     ByVal IsCredit As Boolean, _
@@ -636,7 +636,7 @@ InvoiceHandheldOrders(Database, IsOnsite, "", "", BankAccount, CustomerSiteID)
         Return Me.Invoice(Database, Comment, IsCredit, DateWritten, DatePosted, GUIDReference, IsOnsite, IsIndigent, PreorderEntityID, Finalize, Restriction, PostItemsRestriction, SingleOrderResidentID, BankAccount, False)
     End Function
 
-    Public Function Invoice( _
+    Public Overloads Function Invoice( _
     ByVal Database As clDatabase.Database, _
     ByVal Comment As String, _
     ByVal IsCredit As Boolean, _
@@ -657,7 +657,7 @@ InvoiceHandheldOrders(Database, IsOnsite, "", "", BankAccount, CustomerSiteID)
         Return Me.Invoice(Database, Comment, IsCredit, DateWritten, DatePosted, GUIDReference, IsOnsite, IsIndigent, PreorderEntityID, Finalize, Restriction, PostItemsRestriction, SingleOrderResidentID, BankAccount, PostImmediately, False, 0)
     End Function
 
-    Public Function Invoice( _
+    Public Overloads Function Invoice( _
        ByVal Database As clDatabase.Database, _
        ByVal Comment As String, _
        ByVal IsCredit As Boolean, _

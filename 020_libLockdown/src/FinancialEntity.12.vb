@@ -107,7 +107,7 @@ Partial Public Class FinancialEntity
                             relavantRestrictions.AddRow(Restriction.DataRow)
 
                             Dim restrictedEntities As New FinancialEntityList
-                            restrictedEntities.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident, 0, 0, relavantRestrictions, True, SearchParameterGroup.LogicalOperationEnum.AndOperator, True, True)
+                            restrictedEntities.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident, 0, 0, relavantRestrictions, True, SearchParameterGroup.LogicalOperationEnum.AndOperation, True, True)
 
                             ' Only orders from residents matching the restriction are kept, and
                             ' each resident is added to SaleEntities only once.

@@ -39,7 +39,7 @@ Partial Public Class FinancialEntity
     ''' the surviving resident that receives the balances and debts.
     ''' </summary>
     Public Function MergeResidents(ByVal MergeEntity As FinancialEntity, ByVal DateWritten As Date, ByVal DatePosted As Date, ByVal GUIDReference As String) As Int64
-        Dim DB As clDatabase.Database = libLockdown.GlobalSettings.Database
+        Dim DB As clDatabase.Database = libLockdown.Globals.GlobalSettings.Database
         Dim Trans As Transaction
         Dim rv As Int64 = 0
         Dim LockdownStart As Long
@@ -75,7 +75,7 @@ Partial Public Class FinancialEntity
             EntityList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, MergeEntity.EntityID)
             MergeEntityRef = EntityList.Item(0)
 
-            If libLockdown.GlobalSettings.UserOptions.DisplayBookingID AndAlso libLockdown.GlobalSettings.UserOptions.RequireBookingID Then
+            If libLockdown.Globals.GlobalSettings.UserOptions.DisplayBookingID AndAlso libLockdown.Globals.GlobalSettings.UserOptions.RequireBookingID Then
                 If MergeEntityRef.EntityGroup = EntityGroupEnum.Resident AndAlso MergeEntityRef.BookingID <> "NonResident" Then
                     ' The surviving resident must hold a booking ID of at least 1, so "0" and
                     ' "0.5" both throw. This check runs before any change is made.
@@ -110,7 +110,7 @@ Partial Public Class FinancialEntity
                 DBUpdate()
 
                 'if texas clear sdc numbers
-                If libLockdown.GlobalSettings.UserOptions.TripOrSDCEnabled Then
+                If libLockdown.Globals.GlobalSettings.UserOptions.TripOrSDCEnabled Then
                     SocialSecurityID = String.Empty
                     DriversLicense = String.Empty
                 End If
@@ -134,7 +134,7 @@ Partial Public Class FinancialEntity
                 ' The merge transaction is saved only after the accounts are updated and closed.
                 Trans.DBNew()
 
-                If libLockdown.GlobalSettings.UserOptions.DisplayBookingID AndAlso libLockdown.GlobalSettings.UserOptions.RequireBookingID Then
+                If libLockdown.Globals.GlobalSettings.UserOptions.DisplayBookingID AndAlso libLockdown.Globals.GlobalSettings.UserOptions.RequireBookingID Then
                     Dim TD As New TransactionDetail
                     TD.TransactionID = Trans.TransactionID
                     TD.BookingID = ""
@@ -171,12 +171,12 @@ Partial Public Class FinancialEntity
                 ' Decertification fills DebtCollectionTransCollection keyed by transaction ID. The
                 ' write-off and recertify steps below read it by key, and a missing key yields
                 ' Nothing.
-                If libLockdown.GlobalSettings.UserOptions.TripOrSDCEnabled Then
+                If libLockdown.Globals.GlobalSettings.UserOptions.TripOrSDCEnabled Then
                     DebtTRIPTransList = New TransactionList
                     DebtTRIPTransList.DBFind(True, TransactionList.DBFindEnum.UnclearedBillsByEntityID, EntityID)
                     DebtTRIPTransList.LoadDetailList()
                     For Each Item As Transaction In DebtTRIPTransList
-                        If Item.SecEntityID = libLockdown.GlobalSettings.UserOptions.DebtCollectionFundID Then
+                        If Item.SecEntityID = libLockdown.Globals.GlobalSettings.UserOptions.DebtCollectionFundID Then
                             Call Item.DecertifyTRIPDebt(Item, Me, DebtCollectionTransCollection)
                         End If
                     Next
@@ -192,12 +192,12 @@ Partial Public Class FinancialEntity
                 DebtCollectionTransList.DBFind(True, TransactionList.DBFindEnum.UnclearedBillsByEntityID, EntityID)
                 DebtCollectionTransList.LoadDetailList()
                 Dim OrigTransHT As TransactionList = New TransactionList
-                If libLockdown.GlobalSettings.UserOptions.TripOrSDCEnabled Then
+                If libLockdown.Globals.GlobalSettings.UserOptions.TripOrSDCEnabled Then
                     ' Certified debt transfers are gathered for each parent transaction of the
                     ' uncleared bills, but only when TRIP or SDC is enabled.
                     Dim ParentTxnArr As String() = DebtCollectionTransList.BuildOrigTransactionIDArray
                     For ptCtr As Integer = 0 To ParentTxnArr.Length - 1
-                        OrigTransHT.DBFindV2(True, TransactionList.DBFindEnum.DebtTransfersByParentList, ParentTxnArr(ptCtr), libLockdown.GlobalSettings.UserOptions.DebtCollectionFundID, Nothing, Nothing)
+                        OrigTransHT.DBFindV2(True, TransactionList.DBFindEnum.DebtTransfersByParentList, ParentTxnArr(ptCtr), libLockdown.Globals.GlobalSettings.UserOptions.DebtCollectionFundID, Nothing, Nothing)
                     Next
                 End If
                 For Each debttrans As Transaction In DebtCollectionTransList
@@ -231,7 +231,7 @@ Partial Public Class FinancialEntity
                                 .Type = debttrans.BillType
                                 ' Transferred debts are billed to the current cash drawer's bank
                                 ' account.
-                                .BankAccountID = libLockdown.GlobalSettings.CashDrawer.BankAccountID
+                                .BankAccountID = libLockdown.Globals.GlobalSettings.CashDrawer.BankAccountID
                                 .InvoiceID = CInt(debttrans.InvoiceID)
                                 .DatePosted = DateNow()
                                 .DateWritten = DateNow()
@@ -291,7 +291,7 @@ Partial Public Class FinancialEntity
     End Function
 
     Public Function CloseEntity(Optional ByVal ReleaseTransaction As Transaction = Nothing) As Int64
-        Dim DB As clDatabase.Database = libLockdown.GlobalSettings.Database
+        Dim DB As clDatabase.Database = libLockdown.Globals.GlobalSettings.Database
         Dim Trans As Transaction
         Dim rv As Int64
         Try
@@ -318,7 +318,7 @@ Partial Public Class FinancialEntity
             rv = Trans.TransactionID
 
             ' The booking ID is kept on the close transaction's detail so it survives the release.
-            If libLockdown.GlobalSettings.UserOptions.RequireBookingID AndAlso libLockdown.GlobalSettings.UserOptions.DisplayBookingID Then
+            If libLockdown.Globals.GlobalSettings.UserOptions.RequireBookingID AndAlso libLockdown.Globals.GlobalSettings.UserOptions.DisplayBookingID Then
                 If EntityGroup = EntityGroupEnum.Resident AndAlso BookingID <> "NonResident" Then
                     If CDbl(BookingID) > 0 Then
 
@@ -364,7 +364,7 @@ Partial Public Class FinancialEntity
     End Function
 
     Public Function ReopenEntity(AdmitKit As Boolean, SecondAdmitKit As Boolean, BookInToday As Boolean, OnlyCreateOpenTrans As Boolean, ForceReopenDate As DateTime) As Int64
-        Dim DB As clDatabase.Database = libLockdown.GlobalSettings.Database
+        Dim DB As clDatabase.Database = libLockdown.Globals.GlobalSettings.Database
         Dim Trans As Transaction
         Dim rv As Int64
         Dim CurrentDate As DateTime = DateNow()
@@ -375,14 +375,14 @@ Partial Public Class FinancialEntity
         If Not OnlyCreateOpenTrans Then
             Try
                 For Each PropertyItem As ResidentProperty In GetActiveProperty()
-                    If PropertyItem.PropertyGroupID = libLockdown.GlobalSettings.UserOptions.CreditCardStoragePropertyGroupID Then
+                    If PropertyItem.PropertyGroupID = libLockdown.Globals.GlobalSettings.UserOptions.CreditCardStoragePropertyGroupID Then
                         ' A failed release of one card sends a support email and moves on to the
                         ' next item. The outer catch means a failed property lookup never blocks
                         ' the reopen.
                         Try
                             Call PropertyItem.Release("Credit Card Released on Open", CurrentDate, ReleaseNumber)
                         Catch ex As Exception
-                            Call EMail.SendMailTF(libLockdown.GlobalSettings.UserOptions.TFSupportEmail, "Credit Card Release failure on Open: " & GlobalSettings.Site.Name, _
+                            Call EMail.SendMailTF(libLockdown.Globals.GlobalSettings.UserOptions.TFSupportEmail, "Credit Card Release failure on Open: " & GlobalSettings.Site.Name, _
                                 "Imate " & Me.DisplayName & " was reopened with credit card property on the account.  The deletion of that information failed.", False, "")
                         End Try
                     End If
@@ -408,13 +408,13 @@ Partial Public Class FinancialEntity
             If EntityGroup = EntityGroupEnum.Resident Then
                 Trans.CommentOrig = "RESIDENT RE-OPEN"
                 ' Savings is pointed at the same cash drawer bank account as the primary account.
-                PrimaryBankAccountID = libLockdown.GlobalSettings.CashDrawer.BankAccountID
+                PrimaryBankAccountID = libLockdown.Globals.GlobalSettings.CashDrawer.BankAccountID
                 PrimarySavingsBankAccountID = PrimaryBankAccountID
 
                 'move out of merged state
                 MergeEntityID = 0
 
-                If libLockdown.GlobalSettings.UserOptions.DisplayBookingID AndAlso libLockdown.GlobalSettings.UserOptions.RequireBookingID Then
+                If libLockdown.Globals.GlobalSettings.UserOptions.DisplayBookingID AndAlso libLockdown.Globals.GlobalSettings.UserOptions.RequireBookingID Then
 
                 End If
 
@@ -465,20 +465,20 @@ Partial Public Class FinancialEntity
                 End If
 
                 'note: the required digit length is tested while entering the xml from blocks
-                Dim minpasscode As Integer = libLockdown.GlobalSettings.UserOptions.MinimumPasscode
-                Dim passdigitlength As Integer = libLockdown.GlobalSettings.UserOptions.PasscodeLength
+                Dim minpasscode As Integer = libLockdown.Globals.GlobalSettings.UserOptions.MinimumPasscode
+                Dim passdigitlength As Integer = libLockdown.Globals.GlobalSettings.UserOptions.PasscodeLength
                 Dim maxnumwithlen As Integer = modMisc.GetMaxValueForDigitLength(passdigitlength)
 
                 'if VR (model) then do not require passcode
-                If (libLockdown.GlobalSettings.UserOptions.CalbemexDebitInterfaceEnabled AndAlso libLockdown.GlobalSettings.UserOptions.CalbemexSCPAppendPhoneOrderID) _
-                            And libLockdown.GlobalSettings.UserOptions.CalbemexExternalPinIntegration Then
+                If (libLockdown.Globals.GlobalSettings.UserOptions.CalbemexDebitInterfaceEnabled AndAlso libLockdown.Globals.GlobalSettings.UserOptions.CalbemexSCPAppendPhoneOrderID) _
+                            And libLockdown.Globals.GlobalSettings.UserOptions.CalbemexExternalPinIntegration Then
                     'set passcode to 0 
                     PhonePassword = 0
-                ElseIf libLockdown.GlobalSettings.UserOptions.AssignRandomPIN Then
+                ElseIf libLockdown.Globals.GlobalSettings.UserOptions.AssignRandomPIN Then
                     ' The upper bound is exclusive, so the PIN is at most maxnumwithlen - 1.
                     PhonePassword = SecureRandomNext(minpasscode, maxnumwithlen)
-                    If (libLockdown.GlobalSettings.UserOptions.CalbemexInterfaceEnabled OrElse libLockdown.GlobalSettings.UserOptions.CalbemexWebDebitServiceEnabled) OrElse _
-                        (libLockdown.GlobalSettings.UserOptions.CalbemexDebitInterfaceEnabled AndAlso (Not libLockdown.GlobalSettings.UserOptions.CalbemexSCPAppendPhoneOrderID)) Then
+                    If (libLockdown.Globals.GlobalSettings.UserOptions.CalbemexInterfaceEnabled OrElse libLockdown.Globals.GlobalSettings.UserOptions.CalbemexWebDebitServiceEnabled) OrElse _
+                        (libLockdown.Globals.GlobalSettings.UserOptions.CalbemexDebitInterfaceEnabled AndAlso (Not libLockdown.Globals.GlobalSettings.UserOptions.CalbemexSCPAppendPhoneOrderID)) Then
                         Dim testagain As New FinancialEntityList
                         'verify random passcode wont overlap, else assign again or pick a list method instead
                         Dim bfound As Boolean = False
@@ -493,10 +493,10 @@ Partial Public Class FinancialEntity
                             End If
                         Loop
                     End If
-                ElseIf libLockdown.GlobalSettings.UserOptions.RentaNexInterfaceEnabled Then
+                ElseIf libLockdown.Globals.GlobalSettings.UserOptions.RentaNexInterfaceEnabled Then
                     'phone password position in xml document is ignored in the sp so it must be reset to the default here
                     PhonePassword = 9999
-                ElseIf libLockdown.GlobalSettings.UserOptions.PhonePINSetBirthdateOnBookin Then
+                ElseIf libLockdown.Globals.GlobalSettings.UserOptions.PhonePINSetBirthdateOnBookin Then
                     If PhonePassword = 0 AndAlso Birthday > New Date(1900, 1, 1) Then
                         ' The PIN becomes the birth month and day as a number, e.g. March 7 gives
                         ' "0307" and so 307. This happens only when no PIN is set and a birthday
@@ -511,41 +511,41 @@ Partial Public Class FinancialEntity
 
                 'create bookin fee
                 If AdmitKit Then
-                    Dim UseEnt As FinancialEntity = libLockdown.GlobalSettings.SiteFunds.Find(libLockdown.GlobalSettings.UserOptions.AdmitKitSaleEntityID)
+                    Dim UseEnt As FinancialEntity = libLockdown.Globals.GlobalSettings.SiteFunds.Find(libLockdown.Globals.GlobalSettings.UserOptions.AdmitKitSaleEntityID)
 
                     'create first admit kit charge
                     'could be taxable admit kit
-                    If libLockdown.GlobalSettings.UserOptions.TaxableAdmitKits Then
+                    If libLockdown.Globals.GlobalSettings.UserOptions.TaxableAdmitKits Then
 
                         Dim PushAdmitTaxRecordsTo As FinancialEntity = UseEnt
 
                         'bill admit kit
-                        Call BillInternal(Trans, PushAdmitTaxRecordsTo, 0, libLockdown.GlobalSettings.UserOptions.AdmitKitSalePrice, libLockdown.GlobalSettings.UserOptions.AdmitKitComment,
+                        Call BillInternal(Trans, PushAdmitTaxRecordsTo, 0, libLockdown.Globals.GlobalSettings.UserOptions.AdmitKitSalePrice, libLockdown.Globals.GlobalSettings.UserOptions.AdmitKitComment,
                                                 libLockdown.Transaction.BillTypeEnum.SalesFees, 0, 0, DateNow(), DateNow(), "", 0, 0, 0, True, 0, False, False, UseEnt.SalesTaxInPrice, UseEnt.SalesTaxPercent, 0, False, False, Nothing, 0, 0)
                     Else
                         'admitkit is nontaxable
-                        Call BillInternal(Trans, UseEnt, libLockdown.GlobalSettings.UserOptions.AdmitKitSalePrice, libLockdown.GlobalSettings.UserOptions.AdmitKitComment, _
+                        Call BillInternal(Trans, UseEnt, libLockdown.Globals.GlobalSettings.UserOptions.AdmitKitSalePrice, libLockdown.Globals.GlobalSettings.UserOptions.AdmitKitComment, _
                                       libLockdown.Transaction.BillTypeEnum.SalesFees, 0, 0, DateNow(), DateNow, "", 0, 0, 0, True, 0, False, False, Nothing, 0, 0)
                     End If
 
                 End If
 
                 If SecondAdmitKit Then
-                    Dim UseEnt2 As FinancialEntity = libLockdown.GlobalSettings.SiteFunds.Find(libLockdown.GlobalSettings.UserOptions.SecondAdmitKitSaleEntityID)
+                    Dim UseEnt2 As FinancialEntity = libLockdown.Globals.GlobalSettings.SiteFunds.Find(libLockdown.Globals.GlobalSettings.UserOptions.SecondAdmitKitSaleEntityID)
 
                     'create second admit kit charge
                     'could be taxable admit kit
                     If Not UseEnt2 Is Nothing Then
-                        If libLockdown.GlobalSettings.UserOptions.TaxableAdmitKits Then
+                        If libLockdown.Globals.GlobalSettings.UserOptions.TaxableAdmitKits Then
 
                             Dim PushAdmitTaxRecordsTo As FinancialEntity = UseEnt2
 
                             'bill admit kit
-                            Call BillInternal(Trans, PushAdmitTaxRecordsTo, 0, libLockdown.GlobalSettings.UserOptions.SecondAdmitKitSalePrice, libLockdown.GlobalSettings.UserOptions.SecondAdmitKitComment, _
+                            Call BillInternal(Trans, PushAdmitTaxRecordsTo, 0, libLockdown.Globals.GlobalSettings.UserOptions.SecondAdmitKitSalePrice, libLockdown.Globals.GlobalSettings.UserOptions.SecondAdmitKitComment, _
                                                     libLockdown.Transaction.BillTypeEnum.SalesFees, 0, 0, DateNow(), DateNow(), "", 0, 0, 0, True, 0, False, False, UseEnt2.SalesTaxInPrice, UseEnt2.SalesTaxPercent, 0, False, False, Nothing, 0, 0)
                         Else
                             'admitkit is nontaxable
-                            Call BillInternal(Trans, UseEnt2, libLockdown.GlobalSettings.UserOptions.SecondAdmitKitSalePrice, libLockdown.GlobalSettings.UserOptions.SecondAdmitKitComment, _
+                            Call BillInternal(Trans, UseEnt2, libLockdown.Globals.GlobalSettings.UserOptions.SecondAdmitKitSalePrice, libLockdown.Globals.GlobalSettings.UserOptions.SecondAdmitKitComment, _
                                           libLockdown.Transaction.BillTypeEnum.SalesFees, 0, 0, DateNow(), DateNow, "", 0, 0, 0, True, 0, False, False, Nothing, 0, 0)
                         End If
                     End If
@@ -555,7 +555,7 @@ Partial Public Class FinancialEntity
                 rv = Trans.TransactionID
 
                 'assign booking id
-                If libLockdown.GlobalSettings.UserOptions.RequireBookingID Then
+                If libLockdown.Globals.GlobalSettings.UserOptions.RequireBookingID Then
                     If EntityGroup = EntityGroupEnum.Resident AndAlso BookingID <> "NonResident" Then
                         If CDbl(BookingID) > 0 Then
                             Dim TD As New TransactionDetail
@@ -567,13 +567,13 @@ Partial Public Class FinancialEntity
                 End If
 
                 'Deactivate payment plans if no outstanding balance exists
-                If libLockdown.GlobalSettings.UserOptions.PaymentPlansEnabled Then
+                If libLockdown.Globals.GlobalSettings.UserOptions.PaymentPlansEnabled Then
                     DeactivatePlansOnReopen()
                 End If
 
                 'Post restriction payments should the resident be restricted upon bookin
                 Try
-                    If (EntityGroup = EntityGroupEnum.Resident AndAlso libLockdown.GlobalSettings.UserOptions.AutoBillOnBookin) Then
+                    If (EntityGroup = EntityGroupEnum.Resident AndAlso libLockdown.Globals.GlobalSettings.UserOptions.AutoBillOnBookin) Then
                         CheckRestrictionPayments()
                     End If
                 Catch ex As Exception
@@ -582,7 +582,7 @@ Partial Public Class FinancialEntity
 
                 'Create Re-openings for new world starting at level 5 for update from xml
                 Try
-                    If libLockdown.GlobalSettings.UserOptions.NewWorldMSDInterfaceEnabled Then
+                    If libLockdown.Globals.GlobalSettings.UserOptions.NewWorldMSDInterfaceEnabled Then
                         PrivilegeLevel = 5
                         ' do not care what the sp returns for a privilege level in this process
                     End If
@@ -605,7 +605,7 @@ Partial Public Class FinancialEntity
     End Function
 
     Public Function ChargeBondFee(ParentTransactionID As Long) As Long
-        Dim DB As clDatabase.Database = libLockdown.GlobalSettings.Database
+        Dim DB As clDatabase.Database = libLockdown.Globals.GlobalSettings.Database
         Dim Trans As Transaction
         Dim rv As Long = 0
 
@@ -623,14 +623,14 @@ Partial Public Class FinancialEntity
                 End If
             End If
 
-            UseEnt = libLockdown.GlobalSettings.SiteFunds.Find(libLockdown.GlobalSettings.UserOptions.BondFeeFundID)
+            UseEnt = libLockdown.Globals.GlobalSettings.SiteFunds.Find(libLockdown.Globals.GlobalSettings.UserOptions.BondFeeFundID)
 
             If Trans Is Nothing Then
-                rv = BillInternal(Nothing, UseEnt, libLockdown.GlobalSettings.UserOptions.BondFee, "Bond Processing Fee", _
+                rv = BillInternal(Nothing, UseEnt, libLockdown.Globals.GlobalSettings.UserOptions.BondFee, "Bond Processing Fee", _
                          libLockdown.Transaction.BillTypeEnum.SalesFees, Me.PrimaryBankAccountID, 0, Date.Now, Date.Now, "", 0, 0, 0, True, 0, True, False, Nothing, 0, 0)
             Else
                 ' With a parent, the fee takes the parent's written and posted dates.
-                rv = BillInternal(Trans, UseEnt, libLockdown.GlobalSettings.UserOptions.BondFee, "Bond Processing Fee", _
+                rv = BillInternal(Trans, UseEnt, libLockdown.Globals.GlobalSettings.UserOptions.BondFee, "Bond Processing Fee", _
                          libLockdown.Transaction.BillTypeEnum.SalesFees, Me.PrimaryBankAccountID, 0, Trans.DateWritten, Trans.DatePosted, "", 0, 0, 0, True, 0, True, False, Nothing, 0, 0)
             End If
 
@@ -657,7 +657,7 @@ Partial Public Class FinancialEntity
         ' Amounts of zero or less are refused; nothing is written.
         If Amount > 0 Then
             Try
-                libLockdown.GlobalSettings.Database.JoinTransaction()
+                libLockdown.Globals.GlobalSettings.Database.JoinTransaction()
 
                 Trans = New Transaction
 
@@ -708,8 +708,8 @@ Partial Public Class FinancialEntity
 
                 ' Booking IDs are enforced only for residents when booking IDs are both displayed
                 ' and required. All other cases store "0".
-                If EntityGroup = EntityGroupEnum.Resident AndAlso libLockdown.GlobalSettings.UserOptions.DisplayBookingID AndAlso _
-                                        libLockdown.GlobalSettings.UserOptions.RequireBookingID AndAlso Not BookingID = "NonResident" Then
+                If EntityGroup = EntityGroupEnum.Resident AndAlso libLockdown.Globals.GlobalSettings.UserOptions.DisplayBookingID AndAlso _
+                                        libLockdown.Globals.GlobalSettings.UserOptions.RequireBookingID AndAlso Not BookingID = "NonResident" Then
                     If Not CDbl(BookingID) = 0 Then
                         td.BookingID = BookingID.Trim
                     Else
@@ -725,9 +725,9 @@ Partial Public Class FinancialEntity
 
                 rv = Trans.TransactionID
 
-                libLockdown.GlobalSettings.Database.CommitTransaction()
+                libLockdown.Globals.GlobalSettings.Database.CommitTransaction()
             Catch ex As Exception
-                libLockdown.GlobalSettings.Database.RollbackTransaction()
+                libLockdown.Globals.GlobalSettings.Database.RollbackTransaction()
                 Throw
             End Try
 

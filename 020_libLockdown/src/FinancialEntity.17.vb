@@ -7,17 +7,7 @@ Partial Public Class FinancialEntity
     Implements ISecurityItem
 
 
-    Private mComment As String
 
-    Public Property Comment() As String
-        Get
-            Return mComment
-        End Get
-        Set(ByVal Value As String)
-            ' The value is stored as given, with no trimming, length check or null replacement.
-            mComment = Value
-        End Set
-    End Property
 
     ''' <summary>
     ''' Overload for callers with no depositor details. Everything up to DebtNumber is passed on in

@@ -11,13 +11,6 @@ Imports System.Reflection
 Partial Public Class FinancialEntity
     Inherits TableBase
 
-    Protected _row As clDatabase.dsEntities.EntitiesRow
-
-    ''' <summary>
-    ''' These events are Shared, so every handler receives progress from any PayrollPayments run.
-    ''' </summary>
-    Public Shared Event ProgressUpdate As ProgressUpdateEventHandler
-    Public Shared Event MaximumChanged As MaximumChangedEventHandler
 
 #Region "DB Interaction"
 

@@ -238,23 +238,6 @@ Partial Public Class FinancialEntity
         Return TransID
     End Function
 
-    ''' <summary>
-    ''' Returns a value from MinValue up to but not including MaxValue. For example, Min 100 and Max
-    ''' 1000 give Range 900 and results 100 through 999.
-    ''' </summary>
-    Private Shared Function SecureRandomNext(ByVal MinValue As Integer, ByVal MaxValue As Integer) As Integer
-        ' An empty or inverted range gives no randomness and always returns MinValue.
-        If MaxValue <= MinValue Then Return MinValue
-        Dim Range As Long = CLng(MaxValue) - MinValue
-        Dim Bytes(7) As Byte
-        Using Rng As New System.Security.Cryptography.RNGCryptoServiceProvider
-            Rng.GetBytes(Bytes)
-        End Using
-        Dim Value As ULong = BitConverter.ToUInt64(Bytes, 0)
-        ' Value Mod Range is below Range, and Range fits in an Integer span, so MinValue plus it
-        ' stays below MaxValue and CInt cannot overflow.
-        Return CInt(MinValue + CLng(Value Mod CULng(Range)))
-    End Function
 
     Public Function CollectAllowanceAdd(ByVal Database As Database, ParentTrans As Transaction, ByVal ResidentEntity As FinancialEntity, _
                                         ByVal DateWritten As Date, ByVal DatePosted As Date, ByVal Amount As Integer, _

@@ -51,7 +51,7 @@ Partial Public Class FinancialEntity
     ''' </summary>
     Public Sub New()
         NewPrep()
-        Dim ds As New dsEntities
+        Dim ds As New clDatabase.dsEntities
         NewData(ds)
         NewPost()
     End Sub
@@ -67,7 +67,7 @@ Partial Public Class FinancialEntity
         NewPost()
     End Sub
 
-    Public Sub New(ByRef ds As dsEntities)
+    Public Sub New(ByRef ds As clDatabase.dsEntities)
         NewPrep()
         NewData(ds)
         NewPost()
@@ -78,7 +78,7 @@ Partial Public Class FinancialEntity
     ''' IsOnsiteCommissaryFund are the exceptions and stay null, which their getters read as 0 and
     ''' False. EntityID stays 0 until SetEntityID is called.
     ''' </summary>
-    Private Sub NewData(ByRef ds As dsEntities)
+    Private Sub NewData(ByRef ds As clDatabase.dsEntities)
         _row = ds.Entities.NewEntitiesRow
         _Baserow = _row
         _row.EntityID = 0
@@ -315,7 +315,7 @@ Partial Public Class FinancialEntity
             If _row.PrimarySavingsBankAccountID > 0 Then
                 Return _row.PrimarySavingsBankAccountID
             Else
-                Return libLockdown.GlobalSettings.CashDrawer.BankAccountID
+                Return libLockdown.Globals.GlobalSettings.CashDrawer.BankAccountID
             End If
         End Get
     End Property
@@ -535,7 +535,7 @@ Partial Public Class FinancialEntity
         End Set
     End Property
 
-    Public Property AllowedUserID() As Integer
+    Public Property AllowedUserID() As Integer Implements ISecurityItem.AllowedUserID
         Get
             Return _row.AllowedUserID
         End Get

@@ -27,37 +27,37 @@ Partial Public Class FinancialEntityList
         Select Case Type
             Case DBFindEnum.All
                 myDB.DBSelectQuery(ClearRecords, _ds, _
-                myAdapter, "EntityID", 0, SearchParameter.ParamTestEnum.GT)
+                myAdapter, "EntityID", 0, SearchParameter.ParamTestEnum.GreaterThan)
 
             Case DBFindEnum.AllActive
-                myDB.AddSelectParameter("EntityID", 0, SearchParameter.ParamTestEnum.GT, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityID", 0, SearchParameter.ParamTestEnum.GreaterThan, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.EntityGroup
-                myDB.AddSelectParameter("EntityGroup", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 If Value1 = FinancialEntity.EntityGroupEnum.SiteFund Then
-                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 End If
                 If CType(Value1, Integer) = FinancialEntity.EntityGroupEnum.Resident Then
-                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 End If
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.MultipleEntityIDs
-                myDB.AddSelectParameter("EntityID", Value1, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityID", Value1, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.SiteFunds
-                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.SiteFund, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsBondFund", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.SiteFund, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsBondFund", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.BondFunds
-                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.SiteFund, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsBondFund", "1", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.SiteFund, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsBondFund", "1", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.EntityID
@@ -70,18 +70,18 @@ Partial Public Class FinancialEntityList
                  myAdapter, "Name", Value1, SearchParameter.ParamTestEnum.Equal)
 
             Case DBFindEnum.SiteFundName
-                myDB.AddSelectParameter("Name", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.SiteFund, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("Name", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.SiteFund, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.VendorName
-                myDB.AddSelectParameter("Name", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Vendor, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("Name", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Vendor, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.CustomerName
-                myDB.AddSelectParameter("Name", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.CustomerSite, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("Name", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.CustomerSite, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.ResidentIDString
@@ -142,16 +142,16 @@ Partial Public Class FinancialEntityList
                                myAdapter, "PhoneOrderID", Value1, SearchParameter.ParamTestEnum.Equal)
 
             Case DBFindEnum.SSNAdvanced
-                myDB.AddSelectParameter("SSN", Value1, SearchParameter.ParamTestEnum.LikeWild, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("SSN", Value1, SearchParameter.ParamTestEnum.LikeString, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.SocialSecurityID
-                myDB.AddSelectParameter("SocialSecurityID", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("SocialSecurityID", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.ByDriversLicense
-                myDB.AddSelectParameter("DriversLicense", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("DriversLicense", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.BookingID
@@ -161,181 +161,181 @@ Partial Public Class FinancialEntityList
 
             Case DBFindEnum.BookingIDAdvanced
                 myDB.DBSelectQuery(ClearRecords, _ds, _
-                myAdapter, "BookingID", Value1, SearchParameter.ParamTestEnum.LikeWild)
+                myAdapter, "BookingID", Value1, SearchParameter.ParamTestEnum.LikeString)
 
             Case DBFindEnum.MaxSSNResident
-                myDB.AddSelectParameter(" SSN IN (SELECT MAX(SSN) FROM Entities WHERE EntityGroup = " & FinancialEntity.EntityGroupEnum.Resident & " and EntitySubGroup = " & 0 & " ) ", 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter(" SSN IN (SELECT MAX(SSN) FROM Entities WHERE EntityGroup = " & FinancialEntity.EntityGroupEnum.Resident & " and EntitySubGroup = " & 0 & " ) ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.LastNameActiveOnly
-                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("LastName", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
 
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.LastNameAll
-                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter, "LastName", Value1, SearchParameter.ParamTestEnum.Equal) 'get this table defined
 
 
             Case DBFindEnum.LastNameInactiveOnly
-                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("LastName", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.LastNameActiveOnlyLike
                 Dim strLastName As String = Value1
                 strLastName = strLastName.Trim & "%"
-                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("LastName", strLastName, SearchParameter.ParamTestEnum.LikeWild, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", strLastName, SearchParameter.ParamTestEnum.LikeString, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.ResidentIDList
-                myDB.AddSelectParameter("SSNString", Value1, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("SSNString", Value1, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.LastNameAllLike
-                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 Dim strName2 As String = Value1
                 strName2 = strName2.Trim & "%"
-                myDB.DBSelectQuery(ClearRecords, _ds, myAdapter, "LastName", strName2, SearchParameter.ParamTestEnum.LikeWild) 'get this table defined
+                myDB.DBSelectQuery(ClearRecords, _ds, myAdapter, "LastName", strName2, SearchParameter.ParamTestEnum.LikeString) 'get this table defined
 
             Case DBFindEnum.LastNameInactiveOnlyLike
                 Dim strName2 As String = Value1
                 strName2 = strName2.Trim & "%"
-                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("LastName", strName2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", strName2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.LastNameActiveOnlyLikeMerge
                 Dim strName2 As String = Value1
                 strName2 = strName2.Trim & "%"
-                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("LastName", strName2, SearchParameter.ParamTestEnum.LikeWild, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", strName2, SearchParameter.ParamTestEnum.LikeString, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.LastNameAllLikeMerge
                 Dim strName2 As String = Value1
                 strName2 = strName2.Trim & "%"
-                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.DBSelectQuery(ClearRecords, _ds, myAdapter, "LastName", strName2, SearchParameter.ParamTestEnum.LikeWild) 'get this table defined
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.DBSelectQuery(ClearRecords, _ds, myAdapter, "LastName", strName2, SearchParameter.ParamTestEnum.LikeString) 'get this table defined
 
             Case DBFindEnum.LastNameInactiveOnlyLikeMerge
                 Dim strName2 As String = Value1
                 strName2 = strName2.Trim & "%"
-                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("LastName", strName2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", strName2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.LastNameActiveOnlyFuzzy
-                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("SoundexLastName", SoundEx(Value1), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("SoundexLastName", SoundEx(Value1), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.LastNameInactiveOnlyFuzzy
-                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("SoundexLastName", SoundEx(Value1), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("SoundexLastName", SoundEx(Value1), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.LastNameActiveOnlyLikeFuzzy
                 Dim strlastSoundEx As String = SoundEx(Value1)
                 Dim strlastSoundExTrim As String = strlastSoundEx.TrimEnd(New Char() {"0"c})
                 strlastSoundExTrim &= "%"
-                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("SoundexLastName", strlastSoundExTrim, SearchParameter.ParamTestEnum.LikeWild, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("SoundexLastName", strlastSoundExTrim, SearchParameter.ParamTestEnum.LikeString, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.LastNameAllLikeFuzzy
                 Dim strlastSoundEx As String = SoundEx(Value1)
                 Dim strlastSoundExTrim As String = strlastSoundEx.TrimEnd(New Char() {"0"c})
                 strlastSoundExTrim &= "%"
-                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 Dim strName2 As String = Value1
                 strName2 = strName2.Trim & "%"
-                myDB.DBSelectQuery(ClearRecords, _ds, myAdapter, "LastName", strName2, SearchParameter.ParamTestEnum.LikeWild) 'get this table defined
+                myDB.DBSelectQuery(ClearRecords, _ds, myAdapter, "LastName", strName2, SearchParameter.ParamTestEnum.LikeString) 'get this table defined
 
             Case DBFindEnum.LastNameInactiveOnlyLikeFuzzy
                 Dim strlastSoundEx As String = SoundEx(Value1)
                 Dim strlastSoundExTrim As String = strlastSoundEx.TrimEnd(New Char() {"0"c})
                 strlastSoundExTrim &= "%"
-                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("SoundexLastName", strlastSoundExTrim, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("SoundexLastName", strlastSoundExTrim, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.LastNameActiveOnlyLikeMergeFuzzy
                 Dim strlastSoundEx As String = SoundEx(Value1)
                 Dim strlastSoundExTrim As String = strlastSoundEx.TrimEnd(New Char() {"0"c})
                 strlastSoundExTrim &= "%"
-                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("SoundexLastName", strlastSoundExTrim, SearchParameter.ParamTestEnum.LikeWild, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("SoundexLastName", strlastSoundExTrim, SearchParameter.ParamTestEnum.LikeString, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.LastNameAllLikeMergeFuzzy
                 Dim strlastSoundEx As String = SoundEx(Value1)
                 Dim strlastSoundExTrim As String = strlastSoundEx.TrimEnd(New Char() {"0"c})
                 strlastSoundExTrim &= "%"
-                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.DBSelectQuery(ClearRecords, _ds, myAdapter, "SoundexLastName", strlastSoundExTrim, SearchParameter.ParamTestEnum.LikeWild) 'get this table defined
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.DBSelectQuery(ClearRecords, _ds, myAdapter, "SoundexLastName", strlastSoundExTrim, SearchParameter.ParamTestEnum.LikeString) 'get this table defined
 
             Case DBFindEnum.LastNameInactiveOnlyLikeMergeFuzzy
                 Dim strlastSoundEx As String = SoundEx(Value1)
                 Dim strlastSoundExTrim As String = strlastSoundEx.TrimEnd(New Char() {"0"c})
                 strlastSoundExTrim &= "%"
-                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("SoundexLastName", strlastSoundExTrim, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("SoundexLastName", strlastSoundExTrim, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.WithOrderPreorders
-                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT OrderEntityID FROM PreOrders WHERE IsPosted = 0 ) ", 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT OrderEntityID FROM PreOrders WHERE IsPosted = 0 ) ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.WithUnpostedHandheldOrders
-                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT EntityID FROM HandheldTransactions WHERE IsPosted = 0 ) ", 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT EntityID FROM HandheldTransactions WHERE IsPosted = 0 ) ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.WithPendingCredits
-                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT OrderEntityID FROM InvoiceDetails WHERE QtyPendingCredit > 0) ", 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT OrderEntityID FROM InvoiceDetails WHERE QtyPendingCredit > 0) ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.WithPendingCreditForSaleEntities
@@ -353,15 +353,15 @@ Partial Public Class FinancialEntityList
                 End If
                 If strList.Length = 1 Then Throw New Exception("No sale entity specified for credits for sale entities query")
                 strList &= ")"
-                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT OrderEntityID FROM InvoiceDetails WHERE QtyPendingCredit > 0 AND SaleEntityID IN " & strList & ")", 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT OrderEntityID FROM InvoiceDetails WHERE QtyPendingCredit > 0 AND SaleEntityID IN " & strList & ")", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.WithPendingCreditsNoVend
-                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT OrderEntityID FROM InvoiceDetails WHERE QtyPendingCredit > 0 AND IsVendOrder = 0) ", 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT OrderEntityID FROM InvoiceDetails WHERE QtyPendingCredit > 0 AND IsVendOrder = 0) ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.WithPendingCreditForSaleEntitiesNoVend
@@ -379,147 +379,147 @@ Partial Public Class FinancialEntityList
                 End If
                 If strList.Length = 1 Then Throw New Exception("No sale entity specified for credits for sale entities query")
                 strList &= ")"
-                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT OrderEntityID FROM InvoiceDetails WHERE QtyPendingCredit > 0 AND IsVendOrder = 0 AND SaleEntityID IN " & strList & ")", 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT OrderEntityID FROM InvoiceDetails WHERE QtyPendingCredit > 0 AND IsVendOrder = 0 AND SaleEntityID IN " & strList & ")", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.WithOrdersOnInvoice
-                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT OrderEntityID FROM InvoiceDetails WHERE InvoiceID = " & CLng(Value1) & ") ", 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT OrderEntityID FROM InvoiceDetails WHERE InvoiceID = " & CLng(Value1) & ") ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.WithOrdersOnInvoiceList
-                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT OrderEntityID FROM InvoiceDetails WHERE InvoiceID IN " & BuildNumericIDList(Value1) & ") ", 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT OrderEntityID FROM InvoiceDetails WHERE InvoiceID IN " & BuildNumericIDList(Value1) & ") ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.WithOrdersOfProductID
-                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT OrderEntityID FROM InvoiceDetails WHERE ProductID = " & CLng(Value1) & ") ", 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT OrderEntityID FROM InvoiceDetails WHERE ProductID = " & CLng(Value1) & ") ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.WithRestrictionIDManAssigned
-                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT EntityID FROM RestrictionAssignments WHERE RestrictionID = " & CLng(Value1) & " AND RemovedOn = '" & Date.MaxValue.ToString & "')", 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT EntityID FROM RestrictionAssignments WHERE RestrictionID = " & CLng(Value1) & " AND RemovedOn = '" & Date.MaxValue.ToString & "')", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.ActiveGroup
-                myDB.AddSelectParameter("EntityGroup", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", "1", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", "1", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 If CType(Value1, Integer) = FinancialEntity.EntityGroupEnum.Resident Then
-                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 ElseIf Value1 = FinancialEntity.EntityGroupEnum.SiteFund Then
-                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 End If
-                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
+                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.InactiveGroup
-                myDB.AddSelectParameter("EntityGroup", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 If CType(Value1, Integer) = FinancialEntity.EntityGroupEnum.Resident Then
-                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 ElseIf Value1 = FinancialEntity.EntityGroupEnum.SiteFund Then
-                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 End If
-                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
+                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.InactiveTodayGroup
-                myDB.AddSelectParameter("EntityGroup", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("DateClosed", Value2, SearchParameter.ParamTestEnum.LTEnd, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("DateClosed", Value2, SearchParameter.ParamTestEnum.LessThan, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 If CType(Value1, Integer) = FinancialEntity.EntityGroupEnum.Resident Then
-                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 ElseIf Value1 = FinancialEntity.EntityGroupEnum.SiteFund Then
-                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 End If
-                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
+                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.WithTransactionsSinceDate
-                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT PrimaryEntityID FROM Transactions WHERE DatePosted >= '" & CDate(Value1) & "') ", 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT PrimaryEntityID FROM Transactions WHERE DatePosted >= '" & CDate(Value1) & "') ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.WithTransactionsBetweenDates
-                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT PrimaryEntityID FROM Transactions WHERE DatePosted >= '" & CDate(Value1) & "' and DatePosted < '" & CDate(Value2) & "') ", 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT PrimaryEntityID FROM Transactions WHERE DatePosted >= '" & CDate(Value1) & "' and DatePosted < '" & CDate(Value2) & "') ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.WithSecTransactionsBetweenDates
-                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT SecEntityID FROM Transactions WHERE DatePosted >= '" & CDate(Value1) & "' and DatePosted < '" & CDate(Value2) & "') ", 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT SecEntityID FROM Transactions WHERE DatePosted >= '" & CDate(Value1) & "' and DatePosted < '" & CDate(Value2) & "') ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.WithTransactionsSinceDateInvolvingDisplayEntity
                 myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT PrimaryEntityID FROM Transactions WHERE DatePosted >= '" & CDate(Value1) & "' AND " _
-                & "(PrimaryEntityID = " & CLng(Value2) & " OR SecEntityID = " & CLng(Value2) & " OR ThirdEntityID = " & CLng(Value2) & ")) ", 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                & "(PrimaryEntityID = " & CLng(Value2) & " OR SecEntityID = " & CLng(Value2) & " OR ThirdEntityID = " & CLng(Value2) & ")) ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.WithSecTransactionsSinceDate
-                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT SecEntityID FROM Transactions WHERE DatePosted >= '" & CDate(Value1) & "') ", 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT SecEntityID FROM Transactions WHERE DatePosted >= '" & CDate(Value1) & "') ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.WithSecTransactionsSinceDateInvolvingDisplayEntity
                 myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT SecEntityID FROM Transactions WHERE DatePosted >= '" & CDate(Value1) & "' AND " _
-                & "(PrimaryEntityID = " & CLng(Value2) & " OR SecEntityID = " & CLng(Value2) & " OR ThirdEntityID = " & CLng(Value2) & ")) ", 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                & "(PrimaryEntityID = " & CLng(Value2) & " OR SecEntityID = " & CLng(Value2) & " OR ThirdEntityID = " & CLng(Value2) & ")) ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.FundsToSweep
-                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.SiteFund, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntityID", GlobalSettings.UserOptions.SweepEntityID, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.EXPRESSION_OR)
-                myDB.AddSelectParameter("FundGroupID", Value2, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, 1)
-                myDB.AddSelectParameter("FundGroupID", Nothing, SearchParameter.ParamTestEnum.IsNull, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, 1)
-                myDB.AddSelectParameter("IsBondFund", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntityID", GlobalSettings.UserOptions.GiftCardEntityID, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntityID", GlobalSettings.UserOptions.OverShortEntityID, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntityID", GlobalSettings.UserOptions.EmailFundID, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntityID", GlobalSettings.UserOptions.TimedProductFundID, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.SiteFund, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntityID", GlobalSettings.UserOptions.SweepEntityID, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                myDB.AddSelectParameter("FundGroupID", Value2, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None, False, 1)
+                myDB.AddSelectParameter("FundGroupID", Nothing, SearchParameter.ParamTestEnum.Null, SearchParameter.OrderCriteriaEnum.None, False, 1)
+                myDB.AddSelectParameter("IsBondFund", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntityID", GlobalSettings.UserOptions.GiftCardEntityID, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntityID", GlobalSettings.UserOptions.OverShortEntityID, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntityID", GlobalSettings.UserOptions.EmailFundID, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntityID", GlobalSettings.UserOptions.TimedProductFundID, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 'the funds to sweep list should NOT include giftcards,emails.
-                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
+                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.FundsToSweep_InFundGroup
-                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.SiteFund, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntityID", GlobalSettings.UserOptions.SweepEntityID, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.SiteFund, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntityID", GlobalSettings.UserOptions.SweepEntityID, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 'the funds to sweep list should NOT include giftcards,emails.
-                myDB.AddSelectParameter("FundGroupID", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsBondFund", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntityID", GlobalSettings.UserOptions.GiftCardEntityID, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntityID", GlobalSettings.UserOptions.OverShortEntityID, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntityID", GlobalSettings.UserOptions.EmailFundID, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntityID", GlobalSettings.UserOptions.TimedProductFundID, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("FundGroupID", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsBondFund", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntityID", GlobalSettings.UserOptions.GiftCardEntityID, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntityID", GlobalSettings.UserOptions.OverShortEntityID, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntityID", GlobalSettings.UserOptions.EmailFundID, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntityID", GlobalSettings.UserOptions.TimedProductFundID, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
 
-                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
+                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.WithOrderPreordersForCustomer
-                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT OrderEntityID FROM PreOrders WHERE IsPosted = 0 AND CustomerSiteID = " & CLng(Value1) & " ) ", 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT OrderEntityID FROM PreOrders WHERE IsPosted = 0 AND CustomerSiteID = " & CLng(Value1) & " ) ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.ResidentsActiveWithBalanceBelow
-                myDB.AddSelectParameter("IsActive", "1", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("IsActive", "1", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
 
                 myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT EntityID FROM Accounts WHERE Balance <= " & CDec(Value1) _
                  & " AND AccountNumber = " & CInt(AccountList.AccountType.LIAB_RESIDENT_BALANCES) & " AND SubAccountKey = " & CInt(ResidentBalanceType.ResidentBalanceTypeEnum.Main) _
-                 & " ) ", 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                 & " ) ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
             Case DBFindEnum.ResidentsWithBalanceBelow
                 myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT EntityID FROM Accounts WHERE Balance <= " & CDec(Value1) _
                  & " AND AccountNumber = " & CInt(AccountList.AccountType.LIAB_RESIDENT_BALANCES) & " AND SubAccountKey = " & CInt(ResidentBalanceType.ResidentBalanceTypeEnum.Main) _
-                 & " ) ", 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                 & " ) ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.DOCNumber
@@ -527,83 +527,83 @@ Partial Public Class FinancialEntityList
                  myAdapter, "DOCNumber", Value1.ToString, SearchParameter.ParamTestEnum.Equal)
 
             Case DBFindEnum.ResidentsPendingReleaseAfterBonding
-                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT Transactions.PrimaryEntityID FROM Transactions, TransactionDetails, Entities WHERE Transactions.PrimaryEntityID = Entities.EntityID AND Transactions.DateWritten >= Entities.DateOpened AND Transactions.IsCleared = 1 AND Transactions.TransactionType = " & Transaction.TransactionTypeEnum.BondingIn & " and TransactionDetails.TransactionID = Transactions.TransactionID and TransactionDetails.IgnoreBondRelease=0) ", 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT Transactions.PrimaryEntityID FROM Transactions, TransactionDetails, Entities WHERE Transactions.PrimaryEntityID = Entities.EntityID AND Transactions.DateWritten >= Entities.DateOpened AND Transactions.IsCleared = 1 AND Transactions.TransactionType = " & Transaction.TransactionTypeEnum.BondingIn & " and TransactionDetails.TransactionID = Transactions.TransactionID and TransactionDetails.IgnoreBondRelease=0) ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
                 'finds residents who still have non-bonding fees though all their cleared bonding-in has been cancelled.
             Case DBFindEnum.ResidentsPendingReleaseAfterNonCancelledBonding
-                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT Transactions.PrimaryEntityID FROM Transactions, TransactionDetails, Entities WHERE Transactions.PrimaryEntityID = Entities.EntityID AND Transactions.DateWritten >= Entities.DateOpened AND Transactions.IsCleared = 1 AND Transactions.TransactionType = " & Transaction.TransactionTypeEnum.BondingIn & " and TransactionDetails.TransactionID = Transactions.TransactionID and TransactionDetails.IgnoreBondRelease=0 and TransactionDetails.BondStatus <> 4) ", 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT Transactions.PrimaryEntityID FROM Transactions, TransactionDetails, Entities WHERE Transactions.PrimaryEntityID = Entities.EntityID AND Transactions.DateWritten >= Entities.DateOpened AND Transactions.IsCleared = 1 AND Transactions.TransactionType = " & Transaction.TransactionTypeEnum.BondingIn & " and TransactionDetails.TransactionID = Transactions.TransactionID and TransactionDetails.IgnoreBondRelease=0 and TransactionDetails.BondStatus <> 4) ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.MergeEntityID
-                myDB.AddSelectParameter("MergeEntityID", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("MergeEntityID", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.EntityIDList
-                myDB.AddSelectParameter(" EntityID IN " & BuildNumericIDList(Value1) & "", 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter(" EntityID IN " & BuildNumericIDList(Value1) & "", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
                 'this is used to get a limited number of fields for entities who will not be edited.
             Case DBFindEnum.EntityIDListAndGroup
-                myDB.AddSelectParameter(" EntityID IN " & BuildNumericIDList(Value1) & "", 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter(" EntityID IN " & BuildNumericIDList(Value1) & "", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.EntityIDListForEM
                 myDB.AddJoinParameter("Entities.AssignedUserID", "Users.UserID")
-                myDB.AddSelectParameter(" EntityID IN " & BuildNumericIDList(Value1) & "", 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter(" EntityID IN " & BuildNumericIDList(Value1) & "", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 If Not Value3.ToString.Trim.Length = 0 Then
-                    myDB.AddSelectParameter(" " & Value3.ToString & "", 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                    myDB.AddSelectParameter(" " & Value3.ToString & "", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 End If
                 Select Case CInt(Value2)
                     Case modMisc.ElectronicMonitoringSortOrder.ID
-                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("UserName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
+                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("UserName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                     Case modMisc.ElectronicMonitoringSortOrder.Name
-                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("UserName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
+                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("UserName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                     Case modMisc.ElectronicMonitoringSortOrder.Jurisdiction
-                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("UserName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
+                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("UserName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                     Case modMisc.ElectronicMonitoringSortOrder.District
-                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("UserName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
+                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("UserName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                     Case modMisc.ElectronicMonitoringSortOrder.Type
-                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("UserName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
+                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("UserName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                     Case modMisc.ElectronicMonitoringSortOrder.Officer
-                        myDB.AddSelectParameter("UserName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
+                        myDB.AddSelectParameter("UserName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                     Case Else
                         Throw New Exception("Unknown sort order")
                 End Select
@@ -611,325 +611,325 @@ Partial Public Class FinancialEntityList
 
                 'this version is modified to include unassigned em entities.
             Case DBFindEnum.EntityIDListForEMIncludeUnassigned
-                myDB.AddSelectParameter("Entities.EntityGroup", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("Entities.IsActive", "1", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("Entities.EntityGroup", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("Entities.IsActive", "1", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 If Not Value3.ToString.Trim.Length = 0 Then
-                    myDB.AddSelectParameter(" " & Value3.ToString & "", 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                    myDB.AddSelectParameter(" " & Value3.ToString & "", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 End If
                 Select Case CInt(Value2)
                     Case modMisc.ElectronicMonitoringSortOrder.ID
-                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
+                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                     Case modMisc.ElectronicMonitoringSortOrder.Name
-                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
+                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                     Case modMisc.ElectronicMonitoringSortOrder.Jurisdiction
-                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
+                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                     Case modMisc.ElectronicMonitoringSortOrder.District
-                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
+                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                     Case modMisc.ElectronicMonitoringSortOrder.Type
-                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
+                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                     Case modMisc.ElectronicMonitoringSortOrder.Officer
-                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
+                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                     Case Else
                         Throw New Exception("Unknown sort order")
                 End Select
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter, 0, True)
 
             Case DBFindEnum.ByPhoneID
-                myDB.AddSelectParameter("PIN", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("PIN", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.ActiveGroupOpenBetweenDates
-                myDB.AddSelectParameter("EntityGroup", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", "1", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("DateOpened", Value2, SearchParameter.ParamTestEnum.GTEnd, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("DateOpened", Value3, SearchParameter.ParamTestEnum.LT, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", "1", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("DateOpened", Value2, SearchParameter.ParamTestEnum.GreaterThan, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("DateOpened", Value3, SearchParameter.ParamTestEnum.LessThan, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 If CType(Value1, Integer) = FinancialEntity.EntityGroupEnum.Resident Then
-                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 ElseIf Value1 = FinancialEntity.EntityGroupEnum.SiteFund Then
-                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 End If
-                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
+                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.InactiveGroupCloseBetweenDates
-                myDB.AddSelectParameter("EntityGroup", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("DateClosed", Value2, SearchParameter.ParamTestEnum.GTEnd, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("DateClosed", Value3, SearchParameter.ParamTestEnum.LT, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("DateClosed", Value2, SearchParameter.ParamTestEnum.GreaterThan, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("DateClosed", Value3, SearchParameter.ParamTestEnum.LessThan, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 If CType(Value1, Integer) = FinancialEntity.EntityGroupEnum.Resident Then
-                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 ElseIf Value1 = FinancialEntity.EntityGroupEnum.SiteFund Then
-                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 End If
-                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
+                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
                 'get all residents with an active bill amount (the difference of the debt collection (4000) transactions and the trips and partial bonding coming in since 6 months ago) of more than a certain amount
             Case DBFindEnum.WithActiveBillsGreaterOrEqualTo
-                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("DateClosed", Value2, SearchParameter.ParamTestEnum.GTEnd, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("DateClosed", Value3, SearchParameter.ParamTestEnum.LT, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("DateClosed", Value2, SearchParameter.ParamTestEnum.GreaterThan, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("DateClosed", Value3, SearchParameter.ParamTestEnum.LessThan, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 If CType(Value1, Integer) = FinancialEntity.EntityGroupEnum.Resident Then
-                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 ElseIf Value1 = FinancialEntity.EntityGroupEnum.SiteFund Then
-                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 End If
-                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                myDB.AddSelectParameter("SSNString", "''", SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter(" (SELECT SUM(WriteAmount - ClrAmount) FROM Transactions where TransactionType = 4000 and isVoided=0 and isCleared=0 and PrimaryEntityID = Entities.EntityID AND SecEntityID <> " & GlobalSettings.UserOptions.DebtCollectionFundID & ") > 0", 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("SSNString", "''", SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter(" (SELECT SUM(WriteAmount - ClrAmount) FROM Transactions where TransactionType = 4000 and isVoided=0 and isCleared=0 and PrimaryEntityID = Entities.EntityID AND SecEntityID <> " & GlobalSettings.UserOptions.DebtCollectionFundID & ") > 0", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 'debt is only collectable if it is not held by the debt collection fund.
                 'get balance of debit-collected for residents over n days old.
                 If GlobalSettings.UserOptions.TRIPDebtDaysOlderThan > 0 Then
-                    myDB.AddSelectParameter(" (SELECT SUM(WriteAmount - ClrAmount) FROM Transactions where DatePosted >= '" & Now.Today.AddDays(-1 * GlobalSettings.UserOptions.TRIPDebtDaysOlderThan) & "' and  TransactionType = 4000 and isVoided=0 and isCleared=0 and PrimaryEntityID = Entities.EntityID AND SecEntityID <> " & GlobalSettings.UserOptions.DebtCollectionFundID & " and (SELECT COUNT(*) FROM Transactions WHERE (TransactionType = 4500 or TransactionType = 1000) and PrimaryEntityID = Entities.EntityID and DatePosted >= '" & CDate(Value3) & "')=0) > " & CDec(Value1), 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                    myDB.AddSelectParameter(" (SELECT SUM(WriteAmount - ClrAmount) FROM Transactions where DatePosted >= '" & Now.Today.AddDays(-1 * GlobalSettings.UserOptions.TRIPDebtDaysOlderThan) & "' and  TransactionType = 4000 and isVoided=0 and isCleared=0 and PrimaryEntityID = Entities.EntityID AND SecEntityID <> " & GlobalSettings.UserOptions.DebtCollectionFundID & " and (SELECT COUNT(*) FROM Transactions WHERE (TransactionType = 4500 or TransactionType = 1000) and PrimaryEntityID = Entities.EntityID and DatePosted >= '" & CDate(Value3) & "')=0) > " & CDec(Value1), 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 End If
                 'get balance of debit-collected for residents older than a specific date.
                 If GlobalSettings.UserOptions.TRIPDebtOlderThanDate <> Date.MaxValue Then
-                    myDB.AddSelectParameter(" (SELECT SUM(WriteAmount - ClrAmount) FROM Transactions where DatePosted >= '" & GlobalSettings.UserOptions.TRIPDebtOlderThanDate & "' and  TransactionType = 4000 and isVoided=0 and isCleared=0 and PrimaryEntityID = Entities.EntityID AND SecEntityID <> " & GlobalSettings.UserOptions.DebtCollectionFundID & " and (SELECT COUNT(*) FROM Transactions WHERE (TransactionType = 4500 or TransactionType = 1000) and PrimaryEntityID = Entities.EntityID and DatePosted >= '" & CDate(Value3) & "')=0) > " & CDec(Value1), 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                    myDB.AddSelectParameter(" (SELECT SUM(WriteAmount - ClrAmount) FROM Transactions where DatePosted >= '" & GlobalSettings.UserOptions.TRIPDebtOlderThanDate & "' and  TransactionType = 4000 and isVoided=0 and isCleared=0 and PrimaryEntityID = Entities.EntityID AND SecEntityID <> " & GlobalSettings.UserOptions.DebtCollectionFundID & " and (SELECT COUNT(*) FROM Transactions WHERE (TransactionType = 4500 or TransactionType = 1000) and PrimaryEntityID = Entities.EntityID and DatePosted >= '" & CDate(Value3) & "')=0) > " & CDec(Value1), 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 End If
                 'get balance of debit-collected for residents, regardless of how old the debit-collection transaction is.
                 If GlobalSettings.UserOptions.TRIPDebtDaysOlderThan <= 0 AndAlso GlobalSettings.UserOptions.TRIPDebtOlderThanDate = Date.MaxValue Then
                     'if we do not have a search option for older-than transactions.
                     'get balance of debit-collected for all residents.
-                    myDB.AddSelectParameter(" (SELECT SUM(WriteAmount - ClrAmount) FROM Transactions where TransactionType = 4000 and isVoided=0 and isCleared=0 and PrimaryEntityID = Entities.EntityID AND SecEntityID <> " & GlobalSettings.UserOptions.DebtCollectionFundID & " and (SELECT COUNT(*) FROM Transactions WHERE (TransactionType = 4500 or TransactionType = 1000) and PrimaryEntityID = Entities.EntityID and DatePosted >= '" & CDate(Value3) & "')=0) > " & CDec(Value1), 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                    myDB.AddSelectParameter(" (SELECT SUM(WriteAmount - ClrAmount) FROM Transactions where TransactionType = 4000 and isVoided=0 and isCleared=0 and PrimaryEntityID = Entities.EntityID AND SecEntityID <> " & GlobalSettings.UserOptions.DebtCollectionFundID & " and (SELECT COUNT(*) FROM Transactions WHERE (TransactionType = 4500 or TransactionType = 1000) and PrimaryEntityID = Entities.EntityID and DatePosted >= '" & CDate(Value3) & "')=0) > " & CDec(Value1), 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 End If
 
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.ResidentsCloseBetweenDatesWithBalanceBelow
-                myDB.AddSelectParameter("IsActive", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("DateClosed", Value2, SearchParameter.ParamTestEnum.GTEnd, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("DateClosed", Value3, SearchParameter.ParamTestEnum.LT, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT EntityID FROM Accounts WHERE Balance > 0 AND Balance < " & CDec(Value1) / 100 & " AND AccountNumber = " & CInt(AccountList.AccountType.LIAB_NEGATIVE_RESIDENT_BALANCES) & " AND SubAccountKey = " & CInt(ResidentBalanceType.ResidentBalanceTypeEnum.Main) & " AND BankAccountID = " & CLng(Value4) & " ) ", 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
-                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("IsActive", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("DateClosed", Value2, SearchParameter.ParamTestEnum.GreaterThan, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("DateClosed", Value3, SearchParameter.ParamTestEnum.LessThan, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT EntityID FROM Accounts WHERE Balance > 0 AND Balance < " & CDec(Value1) / 100 & " AND AccountNumber = " & CInt(AccountList.AccountType.LIAB_NEGATIVE_RESIDENT_BALANCES) & " AND SubAccountKey = " & CInt(ResidentBalanceType.ResidentBalanceTypeEnum.Main) & " AND BankAccountID = " & CLng(Value4) & " ) ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
 
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.EntityGroupAndSubGroup
-                myDB.AddSelectParameter("EntityGroup", CInt(Value1), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", CInt(Value2), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", CInt(Value1), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", CInt(Value2), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.NameActiveOnly
-                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("Name", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("Name", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
 
             Case DBFindEnum.NameAll
-                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter, "Name", Value1, SearchParameter.ParamTestEnum.Equal) 'get this table defined
 
             Case DBFindEnum.NameInactiveOnly
-                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("Name", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("Name", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.NameActiveOnlyLike
                 Dim strName As String = Value1
                 strName = strName.Trim & "%"
-                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 'starts-with search on name is not useful-- changed to like-wild.
-                myDB.AddSelectParameter("Name", strName, SearchParameter.ParamTestEnum.LikeWild, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("Name", strName, SearchParameter.ParamTestEnum.LikeString, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 If Value2 = FinancialEntity.EntityGroupEnum.SiteFund Then
-                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 End If
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.NameAllLike
-                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 '2013.07.25 restore the not-housed requirement for cash accounts
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 Dim strName2 As String = Value1
                 strName2 = strName2.Trim & "%"
-                myDB.DBSelectQuery(ClearRecords, _ds, myAdapter, "Name", strName2, SearchParameter.ParamTestEnum.LikeWild) 'get this table defined
+                myDB.DBSelectQuery(ClearRecords, _ds, myAdapter, "Name", strName2, SearchParameter.ParamTestEnum.LikeString) 'get this table defined
 
             Case DBFindEnum.NameInactiveOnlyLike
                 Dim strName2 As String = Value1
                 strName2 = strName2.Trim & "%"
-                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("Name", strName2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("Name", strName2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.NameActiveOnlyLikeMerge
                 Dim strName2 As String = Value1
                 strName2 = strName2.Trim & "%"
-                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 'starts-with search on name is not useful-- changed to like-wild.
-                myDB.AddSelectParameter("Name", strName2, SearchParameter.ParamTestEnum.LikeWild, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("Name", strName2, SearchParameter.ParamTestEnum.LikeString, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.NameAllLikeMerge
                 Dim strName2 As String = Value1
                 strName2 = strName2.Trim & "%"
-                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.DBSelectQuery(ClearRecords, _ds, myAdapter, "Name", strName2, SearchParameter.ParamTestEnum.LikeWild) 'get this table defined
+                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.DBSelectQuery(ClearRecords, _ds, myAdapter, "Name", strName2, SearchParameter.ParamTestEnum.LikeString) 'get this table defined
 
             Case DBFindEnum.NameInactiveOnlyLikeMerge
                 Dim strName2 As String = Value1
                 strName2 = strName2.Trim & "%"
-                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("Name", strName2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("Name", strName2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.NameActiveOnlyFuzzy
-                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("SoundexName", SoundEx(Value1), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("SoundexName", SoundEx(Value1), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.NameInactiveOnlyFuzzy
-                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("SoundexName", SoundEx(Value1), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("SoundexName", SoundEx(Value1), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.NameActiveOnlyLikeFuzzy
                 Dim strSoundEx As String = SoundEx(Value1)
                 Dim strSoundExTrim As String = strSoundEx.TrimEnd(New Char() {"0"c})
                 strSoundExTrim &= "%"
-                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("SoundexName", strSoundExTrim, SearchParameter.ParamTestEnum.LikeWild, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("SoundexName", strSoundExTrim, SearchParameter.ParamTestEnum.LikeString, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.NameAllLikeFuzzy
                 Dim strSoundEx As String = SoundEx(Value1)
                 Dim strSoundExTrim As String = strSoundEx.TrimEnd(New Char() {"0"c})
                 strSoundExTrim &= "%"
-                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 Dim strName2 As String = Value1
                 strName2 = strName2.Trim & "%"
-                myDB.DBSelectQuery(ClearRecords, _ds, myAdapter, "Name", strName2, SearchParameter.ParamTestEnum.LikeWild) 'get this table defined
+                myDB.DBSelectQuery(ClearRecords, _ds, myAdapter, "Name", strName2, SearchParameter.ParamTestEnum.LikeString) 'get this table defined
 
             Case DBFindEnum.NameInactiveOnlyLikeFuzzy
                 Dim strSoundEx As String = SoundEx(Value1)
                 Dim strSoundExTrim As String = strSoundEx.TrimEnd(New Char() {"0"c})
                 strSoundExTrim &= "%"
-                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("SoundexName", strSoundExTrim, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("SoundexName", strSoundExTrim, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.NameActiveOnlyLikeMergeFuzzy
                 Dim strSoundEx As String = SoundEx(Value1)
                 Dim strSoundExTrim As String = strSoundEx.TrimEnd(New Char() {"0"c})
                 strSoundExTrim &= "%"
-                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("SoundexName", strSoundExTrim, SearchParameter.ParamTestEnum.LikeWild, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("SoundexName", strSoundExTrim, SearchParameter.ParamTestEnum.LikeString, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.NameAllLikeMergeFuzzy
                 Dim strSoundEx As String = SoundEx(Value1)
                 Dim strSoundExTrim As String = strSoundEx.TrimEnd(New Char() {"0"c})
                 strSoundExTrim &= "%"
-                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.DBSelectQuery(ClearRecords, _ds, myAdapter, "SoundexName", strSoundExTrim, SearchParameter.ParamTestEnum.LikeWild) 'get this table defined
+                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.DBSelectQuery(ClearRecords, _ds, myAdapter, "SoundexName", strSoundExTrim, SearchParameter.ParamTestEnum.LikeString) 'get this table defined
 
             Case DBFindEnum.NameInactiveOnlyLikeMergeFuzzy
                 Dim strSoundEx As String = SoundEx(Value1)
                 Dim strSoundExTrim As String = strSoundEx.TrimEnd(New Char() {"0"c})
                 strSoundExTrim &= "%"
-                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("SoundexName", strSoundExTrim, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("SoundexName", strSoundExTrim, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.ByPrimaryBankIDs
-                myDB.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.EXPRESSION_OR)
-                myDB.AddSelectParameter("BankAccountID", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, 1)
-                myDB.AddSelectParameter("PrimarySavingsBankAccountID", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, 1)
+                myDB.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                myDB.AddSelectParameter("BankAccountID", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 1)
+                myDB.AddSelectParameter("PrimarySavingsBankAccountID", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 1)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.WithSavingsBalanceForBankAccountID
-                myDB.AddSelectParameter(" EntityID In (Select EntityID FROM Accounts WHERE AccountNumber = " & CInt(AccountList.AccountType.LIAB_RESIDENT_BALANCES) & " And BankAccountID = " & CLng(Value1) & " And (SubAccountKey = " & CInt(ResidentBalanceType.ResidentBalanceTypeEnum.Savings) & " Or SubAccountKey = " & CInt(ResidentBalanceType.ResidentBalanceTypeEnum.SavingsSecondary) & " Or SubAccountKey = " & CInt(ResidentBalanceType.ResidentBalanceTypeEnum.SavingsMedical) & ") And Balance > 0)", 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter(" EntityID In (Select EntityID FROM Accounts WHERE AccountNumber = " & CInt(AccountList.AccountType.LIAB_RESIDENT_BALANCES) & " And BankAccountID = " & CLng(Value1) & " And (SubAccountKey = " & CInt(ResidentBalanceType.ResidentBalanceTypeEnum.Savings) & " Or SubAccountKey = " & CInt(ResidentBalanceType.ResidentBalanceTypeEnum.SavingsSecondary) & " Or SubAccountKey = " & CInt(ResidentBalanceType.ResidentBalanceTypeEnum.SavingsMedical) & ") And Balance > 0)", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.NeedsSettlement
                 myDB.AddJoinParameter("Entities.EntityID", "Accounts.EntityID")
-                myDB.AddSelectParameter("Accounts.BankAccountID", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("Accounts.Balance", 0, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("Accounts.BankAccountID", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("Accounts.Balance", 0, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 'select accounts which belong to entities which have the specified bank account as a primary savings account
-                myDB.AddSelectGroup(3, 0, SearchParameterGroup.LogicalOperationEnum.EXPRESSION_AND)
+                myDB.AddSelectGroup(3, 0, SearchParameterGroup.LogicalOperationEnum.AndOperation)
                 'one group - entities belonging to the correct primary savings bank account
-                myDB.AddSelectGroup(4, 3, SearchParameterGroup.LogicalOperationEnum.EXPRESSION_AND)
-                myDB.AddSelectParameter("Entities.PrimarySavingsBankAccountID", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, 4)
-                myDB.AddSelectParameter("Entities.PrimarySavingsBankAccountID", 0, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, 4)
+                myDB.AddSelectGroup(4, 3, SearchParameterGroup.LogicalOperationEnum.AndOperation)
+                myDB.AddSelectParameter("Entities.PrimarySavingsBankAccountID", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 4)
+                myDB.AddSelectParameter("Entities.PrimarySavingsBankAccountID", 0, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, 4)
                 'one group - entities belonging to the correct primary savings bank account - specific savings accounts
-                myDB.AddSelectGroup(6, 4, SearchParameterGroup.LogicalOperationEnum.EXPRESSION_AND)
-                myDB.AddSelectGroup(10, 6, SearchParameterGroup.LogicalOperationEnum.EXPRESSION_OR)
-                myDB.AddSelectParameter("Accounts.SubAccountKey", ResidentBalanceType.ResidentBalanceTypeEnum.Savings, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, 10)
-                myDB.AddSelectParameter("Accounts.SubAccountKey", ResidentBalanceType.ResidentBalanceTypeEnum.SavingsSecondary, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, 10)
-                myDB.AddSelectParameter("Accounts.SubAccountKey", ResidentBalanceType.ResidentBalanceTypeEnum.SavingsMedical, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, 10)
-                myDB.AddSelectParameter("Accounts.AccountNumber", AccountList.AccountType.LIAB_RESIDENT_BALANCES, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, 6)
+                myDB.AddSelectGroup(6, 4, SearchParameterGroup.LogicalOperationEnum.AndOperation)
+                myDB.AddSelectGroup(10, 6, SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                myDB.AddSelectParameter("Accounts.SubAccountKey", ResidentBalanceType.ResidentBalanceTypeEnum.Savings, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 10)
+                myDB.AddSelectParameter("Accounts.SubAccountKey", ResidentBalanceType.ResidentBalanceTypeEnum.SavingsSecondary, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 10)
+                myDB.AddSelectParameter("Accounts.SubAccountKey", ResidentBalanceType.ResidentBalanceTypeEnum.SavingsMedical, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 10)
+                myDB.AddSelectParameter("Accounts.AccountNumber", AccountList.AccountType.LIAB_RESIDENT_BALANCES, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 6)
                 'select accounts which belong to entities which have the specified bank account as a single (non-primary) savings account
-                myDB.AddSelectGroup(5, 3, SearchParameterGroup.LogicalOperationEnum.EXPRESSION_AND)
-                myDB.AddSelectParameter("Entities.BankAccountID", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, 5)
-                myDB.AddSelectParameter("Entities.BankAccountID", 0, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, 5)
+                myDB.AddSelectGroup(5, 3, SearchParameterGroup.LogicalOperationEnum.AndOperation)
+                myDB.AddSelectParameter("Entities.BankAccountID", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 5)
+                myDB.AddSelectParameter("Entities.BankAccountID", 0, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, 5)
                 'one group - entities single savings bank account residents with debt individual account
-                myDB.AddSelectGroup(7, 5, SearchParameterGroup.LogicalOperationEnum.EXPRESSION_OR)
-                myDB.AddSelectGroup(8, 7, SearchParameterGroup.LogicalOperationEnum.EXPRESSION_AND)
-                myDB.AddSelectParameter("Accounts.SubAccountKey", ResidentBalanceType.ResidentBalanceTypeEnum.Main, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, 8)
-                myDB.AddSelectParameter("Accounts.AccountNumber", AccountList.AccountType.LIAB_RESIDENT_BALANCES, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, 8)
+                myDB.AddSelectGroup(7, 5, SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                myDB.AddSelectGroup(8, 7, SearchParameterGroup.LogicalOperationEnum.AndOperation)
+                myDB.AddSelectParameter("Accounts.SubAccountKey", ResidentBalanceType.ResidentBalanceTypeEnum.Main, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 8)
+                myDB.AddSelectParameter("Accounts.AccountNumber", AccountList.AccountType.LIAB_RESIDENT_BALANCES, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 8)
                 'one group - entities with debt individual account
-                myDB.AddSelectGroup(9, 7, SearchParameterGroup.LogicalOperationEnum.EXPRESSION_AND)
-                myDB.AddSelectParameter("Accounts.AccountNumber", AccountList.AccountType.LIAB_FUND_BALANCE, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, 9)
+                myDB.AddSelectGroup(9, 7, SearchParameterGroup.LogicalOperationEnum.AndOperation)
+                myDB.AddSelectParameter("Accounts.AccountNumber", AccountList.AccountType.LIAB_FUND_BALANCE, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 9)
                 'store the report sql and return the dataset.
 
                 myDB.DBSelectQuery(True, _ds, myAdapter, -1, True)
@@ -937,49 +937,49 @@ Partial Public Class FinancialEntityList
             Case DBFindEnum.ByGUID
                 Dim myguid As String = CType(Value1, String)
                 Dim guidResident As New System.Guid(myguid)
-                myDB.AddSelectParameter("GUIDRef", guidResident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("GUIDRef", guidResident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
             Case DBFindEnum.ByGUIDList
                 If CType(Value1, String).Length = 2 Then
                     Value1 = "('0bc9ed8d-767e-40a9-a86d-aa5e84660ca3')"
                 End If
-                myDB.AddSelectParameter("GUIDRef", Value1, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("GUIDRef", Value1, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.EntityInListNotInList
-                myDB.AddSelectParameter("EntityID", Value1, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("EntityID", Value2, SearchParameter.ParamTestEnum.NotInList, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityID", Value1, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntityID", Value2, SearchParameter.ParamTestEnum.NotInList, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.AllResidentsWithDebt
-                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT EntityID FROM Accounts WHERE AccountNumber = " & CInt(AccountList.AccountType.ASSET_RESIDENT_DEBT) & " AND Balance > 0)", 0, SearchParameter.ParamTestEnum.CustomQuery, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT EntityID FROM Accounts WHERE AccountNumber = " & CInt(AccountList.AccountType.ASSET_RESIDENT_DEBT) & " AND Balance > 0)", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.ResidentsWithDebtInIDList
                 myDB.AddJoinParameter("Entities.EntityID", "Accounts.EntityID")
-                myDB.AddSelectParameter("AccountNumber", AccountList.AccountType.ASSET_RESIDENT_DEBT, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("Balance", 0, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("Entities.EntityID", Value1, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("AccountNumber", AccountList.AccountType.ASSET_RESIDENT_DEBT, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("Balance", 0, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("Entities.EntityID", Value1, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.AllResidentsWithDebtBySubAccount
                 myDB.AddJoinParameter("Entities.EntityID", "Accounts.EntityID")
-                myDB.AddSelectParameter("AccountNumber", AccountList.AccountType.ASSET_RESIDENT_DEBT, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("Balance", 0, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("SubAccountKey", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("AccountNumber", AccountList.AccountType.ASSET_RESIDENT_DEBT, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("Balance", 0, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("SubAccountKey", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.ResidentsByPrivilegeLevelInList
-                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("PrivilegeLevel", Value1, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("PrivilegeLevel", Value1, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.ActiveOnsiteFunds
-                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.SiteFund, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("IsActive", True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.SiteFund, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 'this should also precisely restrict to onsite, but now is given by all funds that hold residents' commissary. This excludes the entity that holds OUR profit.
-                myDB.AddSelectParameter("IsOnsiteCommissaryFund", True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.OmitFromOrder, False, Nothing)
-                myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.NormalASC, False, Nothing)
+                myDB.AddSelectParameter("IsOnsiteCommissaryFund", True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
         End Select
 

@@ -1,7 +1,7 @@
 Imports libLockdown.GenericImport
 
 Partial Public Class FinancialEntityList
-    Inherits clShared.TableCollectionBase(Of FinancialEntity)
+    Inherits TableCollectionBase(Of FinancialEntity)
 
 #Region " Enumerations "
 

@@ -67,7 +67,7 @@ Partial Public Class FinancialEntityList
 #End Region
 
 #Region "TableCollectionBase Implementation"
-    Default Protected Overloads Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
+    Protected Overloads Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
         Get
             Return Me.Item(index)
         End Get

@@ -48,16 +48,16 @@ Public Class ForfeitureList
             Case DBFindEnum.All
                 ' All always clears existing rows, whatever ClearRecords says, and matches every
                 ' ID except 0.
-                D.DBSelectQuery(True, _ds, Adapter, "ForfeitureID", "0", clDatabase.SearchParameter.ParamTestEnum.NotEquals)
+                D.DBSelectQuery(True, _ds, Adapter, "ForfeitureID", "0", clDatabase.SearchParameter.ParamTestEnum.NotEqual)
             Case DBFindEnum.BetweenDates
                 ' Both bounds are inclusive. An omitted date stays 1/1/1900, so leaving out
                 ' EndDate matches nothing after that day. If the column stores times, an EndDate
                 ' with no time part leaves out records later on that day.
-                D.AddSelectParameter("ForfeitureDate", StartDate, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEquals)
-                D.AddSelectParameter("ForfeitureDate", EndDate, clDatabase.SearchParameter.ParamTestEnum.LessThanOrEquals)
+                D.AddSelectParameter("ForfeitureDate", StartDate, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual)
+                D.AddSelectParameter("ForfeitureDate", EndDate, clDatabase.SearchParameter.ParamTestEnum.LessThanOrEqual)
                 D.DBSelectQuery(ClearRecords, _ds, Adapter)
             Case DBFindEnum.ByForfeitureID
-                D.AddSelectParameter("ForfeitureID", Value1, clDatabase.SearchParameter.ParamTestEnum.LessThanOrEquals)
+                D.AddSelectParameter("ForfeitureID", Value1, clDatabase.SearchParameter.ParamTestEnum.LessThanOrEqual)
                 D.DBSelectQuery(ClearRecords, _ds, Adapter)
         End Select
     End Function

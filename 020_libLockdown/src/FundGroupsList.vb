@@ -88,37 +88,37 @@ Public Class FundGroupsList
 
         Select Case Type
             Case DBFindEnum.ByFundGroupID
-                db.AddSelectParameter(cFundGroupID, Value, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter(cFundGroupID, Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
             Case DBFindEnum.All_OrderedByName
                 ' ParamTest None with Ascending adds only the sort order. The empty value does not
                 ' filter anything.
-                db.AddSelectParameter(cName, "", SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter(cName, "", SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
             Case DBFindEnum.AllActive_OrderedByName
-                db.AddSelectParameter(cIsActive, True, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
-                db.AddSelectParameter(cName, "", SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter(cIsActive, True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter(cName, "", SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
             Case DBFindEnum.AllActive_Sweepable_OrderedByName
-                db.AddSelectParameter(cIsActive, True, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
-                db.AddSelectParameter(cPreventSweep, False, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
-                db.AddSelectParameter(cName, "", SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter(cIsActive, True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter(cPreventSweep, False, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter(cName, "", SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
             Case DBFindEnum.ByFundGroupName
-                db.AddSelectParameter(cName, Value, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter(cName, Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
             Case DBFindEnum.ActiveSweepable_InactiveNonSweep_OrderedByName
                 ' Group 1 is an OR attached to group 0, and groups 2 and 3 are AND groups inside
                 ' it. Together they match (IsActive and not PreventSweep) or (not IsActive and
                 ' PreventSweep).
-                db.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.OR_Group)
+                db.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
 
-                db.AddSelectGroup(2, 1, SearchParameterGroup.LogicalOperationEnum.AND_Group)
-                db.AddSelectParameter(cIsActive, True, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 2)
-                db.AddSelectParameter(cPreventSweep, False, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 2)
+                db.AddSelectGroup(2, 1, SearchParameterGroup.LogicalOperationEnum.AndOperation)
+                db.AddSelectParameter(cIsActive, True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 2)
+                db.AddSelectParameter(cPreventSweep, False, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 2)
 
-                db.AddSelectGroup(3, 1, SearchParameterGroup.LogicalOperationEnum.AND_Group)
-                db.AddSelectParameter(cIsActive, False, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 3)
-                db.AddSelectParameter(cPreventSweep, True, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 3)
+                db.AddSelectGroup(3, 1, SearchParameterGroup.LogicalOperationEnum.AndOperation)
+                db.AddSelectParameter(cIsActive, False, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 3)
+                db.AddSelectParameter(cPreventSweep, True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 3)
 
                 ' The name sort is attached to group 0, outside the OR, so it applies to all
                 ' returned rows.
-                db.AddSelectParameter(cName, "", SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter(cName, "", SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
 
 
         End Select

@@ -56,18 +56,18 @@ Public Class FundSweepDetailsList
             Case DBFindEnum.ByTransactionID
                 ' One select parameter is registered on the shared database object for each
                 ' call.
-                oDatabase.AddSelectParameter("TransactionID", Value, ParamTestEnum.ncEqual, OrderCriteriaEnum.None, False, 0)
+                oDatabase.AddSelectParameter("TransactionID", Value, ParamTestEnum.Equal, OrderCriteriaEnum.None, False, 0)
 
             Case DBFindEnum.ByTransactionIDList
                 ' Value is expected to be a parenthesised list, such as the one
                 ' BuildTransactionIDList returns.
-                oDatabase.AddSelectParameter("TransactionID", Value, ParamTestEnum.ncIn, OrderCriteriaEnum.None, False, 0)
+                oDatabase.AddSelectParameter("TransactionID", Value, ParamTestEnum.InList, OrderCriteriaEnum.None, False, 0)
 
 
             Case DBFindEnum.OrderByEndDateDesc
                 ' No filter, only an ordering, so every record is returned with the latest
                 ' EndDate first.
-                oDatabase.AddSelectParameter("EndDate", "", ParamTestEnum.ncNone, OrderCriteriaEnum.Descending, False, 0)
+                oDatabase.AddSelectParameter("EndDate", "", ParamTestEnum.NoTest, OrderCriteriaEnum.Descending, False, 0)
 
             Case Else
                 ' An unknown search type throws before any query runs.

@@ -184,8 +184,8 @@ Public Class IVRCallList
         If EntityID > 0 Then db.AddSelectParameter("EntityID", EntityID, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
         ' Both bounds are inclusive and apply to the start time only, so a call that starts in
         ' range is matched even if it ends after EndDate.
-        db.AddSelectParameter("DateCallStart", EndDate, clDatabase.SearchParameter.ParamTestEnum.LessOrEqual, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
-        db.AddSelectParameter("DateCallStart", StartDate, clDatabase.SearchParameter.ParamTestEnum.GreaterOrEqual, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+        db.AddSelectParameter("DateCallStart", EndDate, clDatabase.SearchParameter.ParamTestEnum.LessThanOrEqual, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+        db.AddSelectParameter("DateCallStart", StartDate, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
         ' The parameters above sit on the shared database object until this query runs, so it must
         ' follow them directly. Existing records are always cleared.
         DBFind(True, type, Value)
@@ -212,7 +212,7 @@ Public Class IVRCallList
 #End Region
 
 #Region "IBindingList Implementation"
-    Default Protected Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
+    Protected Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
         Get
             Return Item(index)
         End Get

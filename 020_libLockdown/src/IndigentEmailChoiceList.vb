@@ -49,50 +49,50 @@ Public Class IndigentEmailChoiceList
         ' above.
         Select Case Type
             Case DBFindEnum.ByResidentGUID
-                db.AddSelectParameter("ResidentGUID", Value1, clDatabase.SearchParameter.ParamTestEnum.eptEqual, clDatabase.SearchParameter.OrderCriteriaEnum.eNone, False, 0)
+                db.AddSelectParameter("ResidentGUID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
                 ' For ByResidentGUID, Value1 is the resident GUID and Value2 the earliest
                 ' EffectiveDate, with the newest effective date first.
-                db.AddSelectParameter("EffectiveDate", Value2, clDatabase.SearchParameter.ParamTestEnum.eptGreaterOrEqual, clDatabase.SearchParameter.OrderCriteriaEnum.eDESC, False, 0)
+                db.AddSelectParameter("EffectiveDate", Value2, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual, clDatabase.SearchParameter.OrderCriteriaEnum.Descending, False, 0)
 
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.ByDate
-                db.AddSelectParameter("ChoiceDate", Value1, clDatabase.SearchParameter.ParamTestEnum.eptGreaterOrEqual, clDatabase.SearchParameter.OrderCriteriaEnum.eNone, False, 0)
+                db.AddSelectParameter("ChoiceDate", Value1, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
                 ' The range is half open, from Value1 up to but not including Value2. For example,
                 ' 1/1 to 2/1 covers all of January and leaves out 2/1.
-                db.AddSelectParameter("ChoiceDate", Value2, clDatabase.SearchParameter.ParamTestEnum.eptLessThan, clDatabase.SearchParameter.OrderCriteriaEnum.eASC, False, 0)
+                db.AddSelectParameter("ChoiceDate", Value2, clDatabase.SearchParameter.ParamTestEnum.LessThan, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
 
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.ByDateOrderBySSN
                 ' The columns are table-qualified because Entities columns join this query.
-                db.AddSelectParameter("IndigentEmailChoices.ChoiceDate", Value1, clDatabase.SearchParameter.ParamTestEnum.eptGreaterOrEqual, clDatabase.SearchParameter.OrderCriteriaEnum.eNone, False, 0)
-                db.AddSelectParameter("IndigentEmailChoices.ChoiceDate", Value2, clDatabase.SearchParameter.ParamTestEnum.eptLessThan, clDatabase.SearchParameter.OrderCriteriaEnum.eNone, False, 0)
+                db.AddSelectParameter("IndigentEmailChoices.ChoiceDate", Value1, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("IndigentEmailChoices.ChoiceDate", Value2, clDatabase.SearchParameter.ParamTestEnum.LessThan, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
                 ' Because this is an inner join, choices whose resident has no Entities row are
                 ' left out.
                 db.AddJoinParameter("IndigentEmailChoices.ResidentGUID", "Entities.GuidRef") 'this is the join parameter.  this will inner join entities to indigent email choices on this.  This can't be the first parameter added in this function
                 ' eptNone adds no test, so this parameter only sorts by the joined column.
-                db.AddSelectParameter("Entities.SSNString", "", clDatabase.SearchParameter.ParamTestEnum.eptNone, clDatabase.SearchParameter.OrderCriteriaEnum.eJoinASC, False, 0)
+                db.AddSelectParameter("Entities.SSNString", "", clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
 
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.ByDateOrderByName
-                db.AddSelectParameter("IndigentEmailChoices.ChoiceDate", Value1, clDatabase.SearchParameter.ParamTestEnum.eptGreaterOrEqual, clDatabase.SearchParameter.OrderCriteriaEnum.eNone, False, 0)
-                db.AddSelectParameter("IndigentEmailChoices.ChoiceDate", Value2, clDatabase.SearchParameter.ParamTestEnum.eptLessThan, clDatabase.SearchParameter.OrderCriteriaEnum.eNone, False, 0)
+                db.AddSelectParameter("IndigentEmailChoices.ChoiceDate", Value1, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("IndigentEmailChoices.ChoiceDate", Value2, clDatabase.SearchParameter.ParamTestEnum.LessThan, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
                 db.AddJoinParameter("IndigentEmailChoices.ResidentGUID", "Entities.GuidRef") 'this is the join parameter.  this will inner join entities to indigent email choices on this.  This can't be the first parameter added in this function
                 ' Sort keys apply in the order they are added: last name, then first name, then
                 ' middle name.
-                db.AddSelectParameter("Entities.LastName", "", clDatabase.SearchParameter.ParamTestEnum.eptNone, clDatabase.SearchParameter.OrderCriteriaEnum.eJoinASC, False, 0)
-                db.AddSelectParameter("Entities.FirstName", "", clDatabase.SearchParameter.ParamTestEnum.eptNone, clDatabase.SearchParameter.OrderCriteriaEnum.eJoinASC, False, 0)
-                db.AddSelectParameter("Entities.MiddleName", "", clDatabase.SearchParameter.ParamTestEnum.eptNone, clDatabase.SearchParameter.OrderCriteriaEnum.eJoinASC, False, 0)
+                db.AddSelectParameter("Entities.LastName", "", clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("Entities.FirstName", "", clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("Entities.MiddleName", "", clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
 
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.ByDateOrderByLocation
-                db.AddSelectParameter("IndigentEmailChoices.ChoiceDate", Value1, clDatabase.SearchParameter.ParamTestEnum.eptGreaterOrEqual, clDatabase.SearchParameter.OrderCriteriaEnum.eNone, False, 0)
-                db.AddSelectParameter("IndigentEmailChoices.ChoiceDate", Value2, clDatabase.SearchParameter.ParamTestEnum.eptLessThan, clDatabase.SearchParameter.OrderCriteriaEnum.eNone, False, 0)
+                db.AddSelectParameter("IndigentEmailChoices.ChoiceDate", Value1, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("IndigentEmailChoices.ChoiceDate", Value2, clDatabase.SearchParameter.ParamTestEnum.LessThan, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
                 db.AddJoinParameter("IndigentEmailChoices.ResidentGUID", "Entities.GuidRef") 'this is the join parameter.  this will inner join entities to indigent email choices on this.  This can't be the first parameter added in this function
                 ' The four location columns sort in order, Location1 first.
-                db.AddSelectParameter("Entities.Location1", "", clDatabase.SearchParameter.ParamTestEnum.eptNone, clDatabase.SearchParameter.OrderCriteriaEnum.eJoinASC, False, 0)
-                db.AddSelectParameter("Entities.Location2", "", clDatabase.SearchParameter.ParamTestEnum.eptNone, clDatabase.SearchParameter.OrderCriteriaEnum.eJoinASC, False, 0)
-                db.AddSelectParameter("Entities.Location3", "", clDatabase.SearchParameter.ParamTestEnum.eptNone, clDatabase.SearchParameter.OrderCriteriaEnum.eJoinASC, False, 0)
-                db.AddSelectParameter("Entities.Location4", "", clDatabase.SearchParameter.ParamTestEnum.eptNone, clDatabase.SearchParameter.OrderCriteriaEnum.eJoinASC, False, 0)
+                db.AddSelectParameter("Entities.Location1", "", clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("Entities.Location2", "", clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("Entities.Location3", "", clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("Entities.Location4", "", clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
 
                 db.DBSelectQuery(ClearRecords, _ds, da)
 

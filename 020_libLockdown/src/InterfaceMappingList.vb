@@ -50,20 +50,20 @@ Public Class InterfaceMappingList
         _iCurrentRow = 0
         Select Case DBFindType
             Case DBFindEnum.ByInterfaceMappingID
-                db.AddSelectParameter("InterfaceMappingID", Value, SearchParameter.ParamTestEnum.ptEqualTo, SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
+                db.AddSelectParameter("InterfaceMappingID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
             Case DBFindEnum.ByExportID
-                db.AddSelectParameter("ExportID", Value, SearchParameter.ParamTestEnum.ptEqualTo, SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
+                db.AddSelectParameter("ExportID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
             Case DBFindEnum.ByMapping1IDListUnexportedGenericBill
                 ' Value is tested with IN, so it is expected to be a list such as the "(-1,4,7)"
                 ' text from BuildMapping1IDList.
-                db.AddSelectParameter("Mapping1ID", Value, SearchParameter.ParamTestEnum.ptIN, SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
+                db.AddSelectParameter("Mapping1ID", Value, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None, False, 0)
                 ' All three tests are added, so a row must be in the list, have ExportID 0 and
                 ' have InterfaceType 2.
-                db.AddSelectParameter("ExportID", 0, SearchParameter.ParamTestEnum.ptEqualTo, SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
-                db.AddSelectParameter("InterfaceType", 2, SearchParameter.ParamTestEnum.ptEqualTo, SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
+                db.AddSelectParameter("ExportID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("InterfaceType", 2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
             Case DBFindEnum.ByVendingMachineID
-                db.AddSelectParameter("InterfaceType", InterfaceMapping.InterfaceTypes.VendingMachineHold, SearchParameter.ParamTestEnum.ptEqualTo, SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
-                db.AddSelectParameter("Mapping1ID", Value, SearchParameter.ParamTestEnum.ptEqualTo, SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
+                db.AddSelectParameter("InterfaceType", InterfaceMapping.InterfaceTypes.VendingMachineHold, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("Mapping1ID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
             Case Else
                 ' When ClearRecords is True, the records were already cleared before this throw,
                 ' and no query runs.
@@ -83,11 +83,11 @@ Public Class InterfaceMappingList
         _iCurrentRow = 0
         Select Case DBFindType
             Case DBFindEnum.ByInterfaceTypeAndExportID
-                db.AddSelectParameter("InterfaceType", Value1, SearchParameter.ParamTestEnum.ptEqualTo, SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
-                db.AddSelectParameter("ExportID", Value2, SearchParameter.ParamTestEnum.ptEqualTo, SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
+                db.AddSelectParameter("InterfaceType", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("ExportID", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
             Case DBFindEnum.ByInterfaceTypeAndMapping1ID
-                db.AddSelectParameter("InterfaceType", Value1, SearchParameter.ParamTestEnum.ptEqualTo, SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
-                db.AddSelectParameter("Mapping1ID", Value2, SearchParameter.ParamTestEnum.ptEqualTo, SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
+                db.AddSelectParameter("InterfaceType", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("Mapping1ID", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
             Case Else
                 Throw New Exception("Unhandled 2 Parameter DBFind Query")
         End Select
@@ -102,9 +102,9 @@ Public Class InterfaceMappingList
         _iCurrentRow = 0
         Select Case DBFindType
             Case DBFindEnum.ByInterfaceTypeAndMapping1IDAndMapping2ID
-                db.AddSelectParameter("InterfaceType", Value1, SearchParameter.ParamTestEnum.ptEqualTo, SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
-                db.AddSelectParameter("Mapping1ID", Value2, SearchParameter.ParamTestEnum.ptEqualTo, SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
-                db.AddSelectParameter("Mapping2ID", Value3, SearchParameter.ParamTestEnum.ptEqualTo, SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
+                db.AddSelectParameter("InterfaceType", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("Mapping1ID", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("Mapping2ID", Value3, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
             Case Else
                 Throw New Exception("Unhandled 3 Parameter DBFind Query")
         End Select

@@ -87,11 +87,11 @@ Public Class InterfaceTransactionDetailList
 
             Case DBFindEnum.ByTransactionID
                 db.DBSelectQuery(ClearRecords, _ds, dara, "TransactionID",
-                        Value, ParamTestEnum.Equals)
+                        Value, ParamTestEnum.Equal)
 
             Case DBFindEnum.ByInterfaceTransactionID
                 db.DBSelectQuery(ClearRecords, _ds, dara, "InterfaceTransactionID",
-                        Value, ParamTestEnum.Equals)
+                        Value, ParamTestEnum.Equal)
 
             Case DBFindEnum.ByDateAndBankAccountID
                 db.DBSelectQuery(ClearRecords, _ds, dara)
@@ -110,18 +110,18 @@ Public Class InterfaceTransactionDetailList
                 db.AddSelectParameter("InterfaceCode", Value)
                 ' The empty value with no test adds ordering by TransactionID, descending, rather
                 ' than a filter.
-                db.AddSelectParameter("TransactionID", "", ParamTestEnum.None, OrderCriteriaEnum.DescendingOrder)
+                db.AddSelectParameter("TransactionID", "", ParamTestEnum.NoTest, OrderCriteriaEnum.Descending)
                 db.DBSelectQuery(ClearRecords, _ds, dara)
 
             Case DBFindEnum.ByTransactionIDInList
-                db.AddSelectParameter("TransactionID", Value, ParamTestEnum.InList, OrderCriteriaEnum.DescendingOrder)
+                db.AddSelectParameter("TransactionID", Value, ParamTestEnum.InList, OrderCriteriaEnum.Descending)
                 db.DBSelectQuery(ClearRecords, _ds, dara)
                 'changes for retail GC number issue
             Case DBFindEnum.ByGCNumberInList
                 ' The codes are passed pre-formatted as the bracketed string "(5,26)" for the
                 ' InList test.
                 Dim listOfCode As String = "(" & 5 & "," & 26 & ")"
-                db.AddSelectParameter("InterfaceTransactionID", Value, ParamTestEnum.InList, OrderCriteriaEnum.DescendingOrder)
+                db.AddSelectParameter("InterfaceTransactionID", Value, ParamTestEnum.InList, OrderCriteriaEnum.Descending)
                 db.AddSelectParameter("InterfaceCode", listOfCode, ParamTestEnum.InList)
                 db.DBSelectQuery(ClearRecords, _ds, dara)
         End Select
@@ -181,10 +181,10 @@ Public Class InterfaceTransactionDetailList
                 db.AddJoinParameter("InterfaceTransactionDetails.TransactionID", "Transactions.TransactionID")
                 db.AddSelectParameter(
                         "DatePosted", StartDate,
-                        ParamTestEnum.GreaterThanOrEqualsTo)
+                        ParamTestEnum.GreaterThanOrEqual)
                 db.AddSelectParameter(
                         "DatePosted", EndDate,
-                        ParamTestEnum.LessThanOrEqualsTo)
+                        ParamTestEnum.LessThanOrEqual)
                 db.AddSelectParameter("BankAccountID", Value)
         End Select
 
@@ -241,7 +241,7 @@ Public Class InterfaceTransactionDetailList
                     sbCritString.Remove(sbCritString.Length - 2, 2)
                     sbCritString.Append(")")
                     db.AddSelectParameter(sbCritString.ToString,
-                                     0, ParamTestEnum.Raw)
+                                     0, ParamTestEnum.Passthrough)
 
                     db.DBSelectQuery(If(iCount = 2000, True, False),
                                     _ds, dara)
@@ -260,7 +260,7 @@ Public Class InterfaceTransactionDetailList
                 sbCritString.Remove(sbCritString.Length - 2, 2)
                 sbCritString.Append(")")
                 db.AddSelectParameter(sbCritString.ToString,
-                                     0, ParamTestEnum.Raw)
+                                     0, ParamTestEnum.Passthrough)
 
                 ' The leftover batch clears the dataset only when it is the sole query, meaning
                 ' there were fewer than 2000 transactions in total. Otherwise it appends to the

@@ -665,33 +665,33 @@ Public Class InventoryDetailList
                 ' Selects the rows at the latest DateOrdered on or before Value2 with a nonzero
                 ' ResidentPrice. If several rows share that date, all of them return. CLng forces
                 ' Value1 to a number, and single quotes in Value2 are doubled.
-                db.AddSelectParameter(" ProductID = " & CLng(Value1) & " AND ResidentPrice <> 0 and DateOrdered IN (SELECT MAX(DateOrdered) FROM InventoryDetails WHERE ProductID = " & CLng(Value1) & " AND ResidentPrice <> 0 AND DateOrdered <= '" & Replace(CStr(Value2), "'", "''") & "')", 0, SearchParameter.ParamTestEnum.ParamTestCustomSQL)
+                db.AddSelectParameter(" ProductID = " & CLng(Value1) & " AND ResidentPrice <> 0 and DateOrdered IN (SELECT MAX(DateOrdered) FROM InventoryDetails WHERE ProductID = " & CLng(Value1) & " AND ResidentPrice <> 0 AND DateOrdered <= '" & Replace(CStr(Value2), "'", "''") & "')", 0, SearchParameter.ParamTestEnum.Passthrough)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.ProductNearestAfterDate '(value1 = productID, value2 = date)
                 ' This mirrors the case above, using the earliest DateOrdered on or after Value2.
-                db.AddSelectParameter(" ProductID = " & CLng(Value1) & " AND ResidentPrice <> 0 and DateOrdered IN (SELECT MIN(DateOrdered) FROM InventoryDetails WHERE ProductID = " & CLng(Value1) & " AND ResidentPrice <> 0 AND DateOrdered >= '" & Replace(CStr(Value2), "'", "''") & "')", 0, SearchParameter.ParamTestEnum.ParamTestCustomSQL)
+                db.AddSelectParameter(" ProductID = " & CLng(Value1) & " AND ResidentPrice <> 0 and DateOrdered IN (SELECT MIN(DateOrdered) FROM InventoryDetails WHERE ProductID = " & CLng(Value1) & " AND ResidentPrice <> 0 AND DateOrdered >= '" & Replace(CStr(Value2), "'", "''") & "')", 0, SearchParameter.ParamTestEnum.Passthrough)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.ByTransactionIDProductID
-                db.AddSelectParameter("TransactionID", Value1, SearchParameter.ParamTestEnum.ParamTestUserDefined)
-                db.AddSelectParameter("ProductID", Value2, SearchParameter.ParamTestEnum.ParamTestUserDefined)
+                db.AddSelectParameter("TransactionID", Value1, SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("ProductID", Value2, SearchParameter.ParamTestEnum.Equal)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.ByTypeAndProductID
-                db.AddSelectParameter("Type", Value1, SearchParameter.ParamTestEnum.ParamTestUserDefined)
-                db.AddSelectParameter("InventoryDetails.ProductID", Value2, SearchParameter.ParamTestEnum.ParamTestUserDefined)
+                db.AddSelectParameter("Type", Value1, SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("InventoryDetails.ProductID", Value2, SearchParameter.ParamTestEnum.Equal)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             ' Value1 is the invoice ID, Value2 is matched against CustomerEntities.SSNString, and
             ' Value3 is the product order code.
             Case DBFindEnum.ResidentSaledetailsByResidentIDandInvoiceID
-                db.AddSelectParameter("Type", InventoryDetail.InventoryDetailType.ResidentOrder, SearchParameter.ParamTestEnum.ParamTestUserDefined)
+                db.AddSelectParameter("Type", InventoryDetail.InventoryDetailType.ResidentOrder, SearchParameter.ParamTestEnum.Equal)
                 db.AddJoinParameter("InventoryDetails.CustomerEntityID", "CustomerEntities.CustomerEntityID")
                 db.AddJoinParameter("InventoryDetails.TransactionID", "Transactions.TransactionID")
-                db.AddSelectParameter("Transactions.InvoiceID", Value1, SearchParameter.ParamTestEnum.ParamTestUserDefined)
-                db.AddSelectParameter("CustomerEntities.SSNString", Value2, SearchParameter.ParamTestEnum.ParamTestUserDefined)
-                db.AddSelectParameter("ProductOrderCode", Value3, SearchParameter.ParamTestEnum.ParamTestUserDefined)
+                db.AddSelectParameter("Transactions.InvoiceID", Value1, SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("CustomerEntities.SSNString", Value2, SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("ProductOrderCode", Value3, SearchParameter.ParamTestEnum.Equal)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.ByCreditReference
-                db.AddSelectParameter("CreditReference", Value1, SearchParameter.ParamTestEnum.ParamTestUserDefined)
-                db.AddSelectParameter("CustomerSiteID", Value2, SearchParameter.ParamTestEnum.ParamTestUserDefined)
+                db.AddSelectParameter("CreditReference", Value1, SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("CustomerSiteID", Value2, SearchParameter.ParamTestEnum.Equal)
                 db.DBSelectQuery(ClearRecords, _ds, da)
 
             Case Else
@@ -730,14 +730,14 @@ Public Class InventoryDetailList
             ' Value1 is the detail type, Value2 and Value3 bound DateReceived inclusively, and
             ' Value4 is the AddType list for the IN test.
             Case DBFindEnum.ByTypeAndTransactionAddTypeNoVoids
-                db.AddSelectParameter("InventoryDetails.Type", Value1, SearchParameter.ParamTestEnum.ParamTestUserDefined)
+                db.AddSelectParameter("InventoryDetails.Type", Value1, SearchParameter.ParamTestEnum.Equal)
                 ' The joined Transactions rows are those whose ParentTransactionID is the detail's
                 ' transaction. AddType and IsVoided are tested on those rows.
                 db.AddJoinParameter("InventoryDetails.TransactionID", "Transactions.ParentTransactionID")
-                db.AddSelectParameter("InventoryDetails.DateReceived", Value2, SearchParameter.ParamTestEnum.ParamTestDateOnOrAfter)
-                db.AddSelectParameter("InventoryDetails.DateReceived", Value3, SearchParameter.ParamTestEnum.ParamTestDateBeforeOrOn)
-                db.AddSelectParameter("Transactions.AddType", Value4, SearchParameter.ParamTestEnum.ParamTestIN)
-                db.AddSelectParameter("Transactions.IsVoided", "0", SearchParameter.ParamTestEnum.ParamTestUserDefined)
+                db.AddSelectParameter("InventoryDetails.DateReceived", Value2, SearchParameter.ParamTestEnum.GreaterThanOrEqual)
+                db.AddSelectParameter("InventoryDetails.DateReceived", Value3, SearchParameter.ParamTestEnum.LessThanOrEqual)
+                db.AddSelectParameter("Transactions.AddType", Value4, SearchParameter.ParamTestEnum.InList)
+                db.AddSelectParameter("Transactions.IsVoided", "0", SearchParameter.ParamTestEnum.Equal)
                 db.DBSelectQuery(ClearRecords, _ds, da, 0, True)
             Case Else
                 DBFind(ClearRecords, Type, Value1)
@@ -786,8 +786,8 @@ Public Class InventoryDetailList
         DB.AddSelectParameter("ProductOrderCode", 0, , SearchParameter.OrderCriteriaEnum.Ascending)
         ' Both lists go into IN tests, so each must be in the form BuildIDList produces, such as
         ' "(-1,4,9)".
-        DB.AddSelectParameter("ProductID", ProductIDsList, SearchParameter.ParamTestEnum.ParamTestIN)
-        DB.AddSelectParameter("TransactionID", TransactionIDs, SearchParameter.ParamTestEnum.ParamTestIN)
+        DB.AddSelectParameter("ProductID", ProductIDsList, SearchParameter.ParamTestEnum.InList)
+        DB.AddSelectParameter("TransactionID", TransactionIDs, SearchParameter.ParamTestEnum.InList)
     End Sub
 
     Public Sub FindInventoryDetailsForProductsTransactions(ByVal ProductIDsList As String, ByVal TransactionIDs As String)
@@ -800,7 +800,7 @@ Public Class InventoryDetailList
 
 
         DB.DBSelectQuery(True, _ds, da, "InventoryDetails.InventoryDetailID", , _
-                       SearchParameter.ParamTestEnum.ParamTestNone)
+                       SearchParameter.ParamTestEnum.NoTest)
     End Sub
 
     Public Function DBFind(ByVal ClearRecords As Boolean, _
@@ -817,11 +817,11 @@ Public Class InventoryDetailList
         ' forwarded DBFind runs, so they must be added before that call.
         db.AddJoinParameter("InventoryDetails.TransactionID", "Transactions.TransactionID")
         db.AddJoinParameter("Transactions.PrimaryEntityID", "Entities.EntityID")
-        db.AddSelectParameter("Transactions.DatePosted", StartDate, SearchParameter.ParamTestEnum.ParamTestDateOnOrAfter)
-        db.AddSelectParameter("Transactions.DatePosted", EndDate, SearchParameter.ParamTestEnum.ParamTestDateBeforeOrOn)
-        db.AddSelectParameter("Entities.EntityID", EntityID, SearchParameter.ParamTestEnum.ParamTestUserDefined)
-        db.AddSelectParameter("Transactions.IsVoided", 0, SearchParameter.ParamTestEnum.ParamTestUserDefined)
-        db.AddSelectParameter("Transactions.IsPosted", 1, SearchParameter.ParamTestEnum.ParamTestUserDefined)
+        db.AddSelectParameter("Transactions.DatePosted", StartDate, SearchParameter.ParamTestEnum.GreaterThanOrEqual)
+        db.AddSelectParameter("Transactions.DatePosted", EndDate, SearchParameter.ParamTestEnum.LessThanOrEqual)
+        db.AddSelectParameter("Entities.EntityID", EntityID, SearchParameter.ParamTestEnum.Equal)
+        db.AddSelectParameter("Transactions.IsVoided", 0, SearchParameter.ParamTestEnum.Equal)
+        db.AddSelectParameter("Transactions.IsPosted", 1, SearchParameter.ParamTestEnum.Equal)
 
         Me.DBFind(ClearRecords, Type, Value)
 
@@ -839,13 +839,13 @@ Public Class InventoryDetailList
         Dim da As IDbDataAdapter = GlobalSettings.Database.TableAdapters.InventoryDetails.DataAdapter
 
         db.AddJoinParameter("InventoryDetails.TransactionID", "Transactions.TransactionID")
-        db.AddSelectParameter("Transactions.DatePosted", StartDate, SearchParameter.ParamTestEnum.ParamTestDateOnOrAfter)
-        db.AddSelectParameter("Transactions.DatePosted", EndDate, SearchParameter.ParamTestEnum.ParamTestDateBeforeOrOn)
-        db.AddSelectParameter("Transactions.IsVoided", 0, SearchParameter.ParamTestEnum.ParamTestUserDefined)
-        db.AddSelectParameter("Transactions.IsPosted", 1, SearchParameter.ParamTestEnum.ParamTestUserDefined)
+        db.AddSelectParameter("Transactions.DatePosted", StartDate, SearchParameter.ParamTestEnum.GreaterThanOrEqual)
+        db.AddSelectParameter("Transactions.DatePosted", EndDate, SearchParameter.ParamTestEnum.LessThanOrEqual)
+        db.AddSelectParameter("Transactions.IsVoided", 0, SearchParameter.ParamTestEnum.Equal)
+        db.AddSelectParameter("Transactions.IsPosted", 1, SearchParameter.ParamTestEnum.Equal)
         ' Excludes customer invoice transactions. The date range on DatePosted is inclusive at
         ' both ends.
-        db.AddSelectParameter("Transactions.TransactionType", Transaction.TransactionType.CustomerInvoice, SearchParameter.ParamTestEnum.ParamTestNOTLike)
+        db.AddSelectParameter("Transactions.TransactionType", Transaction.TransactionType.CustomerInvoice, SearchParameter.ParamTestEnum.NotLikeString)
 
         Me.DBFind(ClearRecords, Type, Value1, Value2)
 
@@ -868,70 +868,70 @@ Public Class InventoryDetailList
         Select Case Type
             Case DBFindEnum.All
                 db.DBSelectQuery(ClearRecords, _ds, da, "InventoryDetails.InventoryDetailID", , _
-                       SearchParameter.ParamTestEnum.ParamTestNone)
+                       SearchParameter.ParamTestEnum.NoTest)
             Case DBFindEnum.ByID
                 db.DBSelectQuery(ClearRecords, _ds, da, "InventoryDetailID", Value, _
-                       SearchParameter.ParamTestEnum.ParamTestUserDefined)
+                       SearchParameter.ParamTestEnum.Equal)
             Case DBFindEnum.ByTransactionID
                 db.DBSelectQuery(ClearRecords, _ds, da, "TransactionID", Value, _
-                       SearchParameter.ParamTestEnum.ParamTestUserDefined)
+                       SearchParameter.ParamTestEnum.Equal)
             Case DBFindEnum.ByType
                 db.DBSelectQuery(ClearRecords, _ds, da, "Type", Value, _
-                       SearchParameter.ParamTestEnum.ParamTestUserDefined)
+                       SearchParameter.ParamTestEnum.Equal)
             Case DBFindEnum.ByCustomerEntityID
                 db.DBSelectQuery(ClearRecords, _ds, da, "CustomerEntityID", Value, _
-                       SearchParameter.ParamTestEnum.ParamTestUserDefined)
+                       SearchParameter.ParamTestEnum.Equal)
             Case DBFindEnum.ByCustomerEntityIDNotVoided
                 db.AddJoinParameter("InventoryDetails.TransactionID", "Transactions.TransactionID")
-                db.AddSelectParameter("Transactions.IsVoided", False, SearchParameter.ParamTestEnum.ParamTestUserDefined)
+                db.AddSelectParameter("Transactions.IsVoided", False, SearchParameter.ParamTestEnum.Equal)
                 db.DBSelectQuery(ClearRecords, _ds, da, "InventoryDetails.CustomerEntityID", Value, _
-                    SearchParameter.ParamTestEnum.ParamTestUserDefined)
+                    SearchParameter.ParamTestEnum.Equal)
             Case DBFindEnum.InventorySaleDetailsByTransactionID
-                db.AddSelectParameter("Type", InventoryDetail.InventoryDetailType.InventorySale, SearchParameter.ParamTestEnum.ParamTestUserDefined)
-                db.AddSelectParameter("TransactionID", Value, SearchParameter.ParamTestEnum.ParamTestUserDefined)
+                db.AddSelectParameter("Type", InventoryDetail.InventoryDetailType.InventorySale, SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("TransactionID", Value, SearchParameter.ParamTestEnum.Equal)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.ResidentSaleDetailsByTransactionID
-                db.AddSelectParameter("Type", InventoryDetail.InventoryDetailType.ResidentOrder, SearchParameter.ParamTestEnum.ParamTestUserDefined)
-                db.AddSelectParameter("TransactionID", Value, SearchParameter.ParamTestEnum.ParamTestUserDefined)
+                db.AddSelectParameter("Type", InventoryDetail.InventoryDetailType.ResidentOrder, SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("TransactionID", Value, SearchParameter.ParamTestEnum.Equal)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.ResidentSaleDetailsByCustomerEntityIDInList
-                db.AddSelectParameter("Type", InventoryDetail.InventoryDetailType.ResidentOrder, SearchParameter.ParamTestEnum.ParamTestUserDefined)
-                db.AddSelectParameter("CustomerEntityID", Value, SearchParameter.ParamTestEnum.ParamTestIN)
+                db.AddSelectParameter("Type", InventoryDetail.InventoryDetailType.ResidentOrder, SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("CustomerEntityID", Value, SearchParameter.ParamTestEnum.InList)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.ResidentSaleDetailsByCustomerEntityIDInListNotVoided
-                db.AddSelectParameter("InventoryDetails.Type", InventoryDetail.InventoryDetailType.ResidentOrder, SearchParameter.ParamTestEnum.ParamTestUserDefined)
-                db.AddSelectParameter("InventoryDetails.CustomerEntityID", Value, SearchParameter.ParamTestEnum.ParamTestIN)
+                db.AddSelectParameter("InventoryDetails.Type", InventoryDetail.InventoryDetailType.ResidentOrder, SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("InventoryDetails.CustomerEntityID", Value, SearchParameter.ParamTestEnum.InList)
                 db.AddJoinParameter("InventoryDetails.TransactionID", "Transactions.TransactionID")
-                db.AddSelectParameter("Transactions.IsVoided", False, SearchParameter.ParamTestEnum.ParamTestUserDefined)
+                db.AddSelectParameter("Transactions.IsVoided", False, SearchParameter.ParamTestEnum.Equal)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.ResidentSaleDetailsByTransactionIDList
-                db.AddSelectParameter("Type", InventoryDetail.InventoryDetailType.ResidentOrder, SearchParameter.ParamTestEnum.ParamTestUserDefined)
-                db.AddSelectParameter("TransactionID", Value, SearchParameter.ParamTestEnum.ParamTestIN)
+                db.AddSelectParameter("Type", InventoryDetail.InventoryDetailType.ResidentOrder, SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("TransactionID", Value, SearchParameter.ParamTestEnum.InList)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.InventorySaleDetailsByTransactionIDListNoVoids
-                db.AddSelectParameter("InventoryDetails.Type", InventoryDetail.InventoryDetailType.InventorySale, SearchParameter.ParamTestEnum.ParamTestUserDefined)
-                db.AddSelectParameter("InventoryDetails.TransactionID", Value, SearchParameter.ParamTestEnum.ParamTestIN)
+                db.AddSelectParameter("InventoryDetails.Type", InventoryDetail.InventoryDetailType.InventorySale, SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("InventoryDetails.TransactionID", Value, SearchParameter.ParamTestEnum.InList)
                 db.AddJoinParameter("InventoryDetails.TransactionID", "Transactions.TransactionID")
-                db.AddSelectParameter("Transactions.IsVoided", 0, SearchParameter.ParamTestEnum.ParamTestUserDefined)
+                db.AddSelectParameter("Transactions.IsVoided", 0, SearchParameter.ParamTestEnum.Equal)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.ResidentSaleDetailsByTransactionIDListNoVoids
-                db.AddSelectParameter("InventoryDetails.Type", InventoryDetail.InventoryDetailType.ResidentOrder, SearchParameter.ParamTestEnum.ParamTestUserDefined)
-                db.AddSelectParameter("InventoryDetails.TransactionID", Value, SearchParameter.ParamTestEnum.ParamTestIN)
+                db.AddSelectParameter("InventoryDetails.Type", InventoryDetail.InventoryDetailType.ResidentOrder, SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("InventoryDetails.TransactionID", Value, SearchParameter.ParamTestEnum.InList)
                 db.AddJoinParameter("InventoryDetails.TransactionID", "Transactions.TransactionID")
-                db.AddSelectParameter("Transactions.IsVoided", 0, SearchParameter.ParamTestEnum.ParamTestUserDefined)
+                db.AddSelectParameter("Transactions.IsVoided", 0, SearchParameter.ParamTestEnum.Equal)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.InventorySaleDetailsByTransactionIDInList
-                db.AddSelectParameter("InventoryDetails.TransactionID", Value, SearchParameter.ParamTestEnum.ParamTestIN)
-                db.AddSelectParameter("Type", InventoryDetail.InventoryDetailType.InventorySale, SearchParameter.ParamTestEnum.ParamTestUserDefined)
+                db.AddSelectParameter("InventoryDetails.TransactionID", Value, SearchParameter.ParamTestEnum.InList)
+                db.AddSelectParameter("Type", InventoryDetail.InventoryDetailType.InventorySale, SearchParameter.ParamTestEnum.Equal)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.InventorySaleDetailsByCustomerSiteIDInList
-                db.AddSelectParameter("CustomerSiteID", Value, SearchParameter.ParamTestEnum.ParamTestIN)
-                db.AddSelectParameter("Type", InventoryDetail.InventoryDetailType.InventorySale, SearchParameter.ParamTestEnum.ParamTestUserDefined)
+                db.AddSelectParameter("CustomerSiteID", Value, SearchParameter.ParamTestEnum.InList)
+                db.AddSelectParameter("Type", InventoryDetail.InventoryDetailType.InventorySale, SearchParameter.ParamTestEnum.Equal)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.ByTypeNoVoids
-                db.AddSelectParameter("InventoryDetails.Type", Value, SearchParameter.ParamTestEnum.ParamTestUserDefined)
+                db.AddSelectParameter("InventoryDetails.Type", Value, SearchParameter.ParamTestEnum.Equal)
                 db.AddJoinParameter("InventoryDetails.TransactionID", "Transactions.TransactionID")
-                db.AddSelectParameter("Transactions.IsVoided", 0, SearchParameter.ParamTestEnum.ParamTestUserDefined)
+                db.AddSelectParameter("Transactions.IsVoided", 0, SearchParameter.ParamTestEnum.Equal)
                 db.DBSelectQuery(ClearRecords, _ds, da)
         End Select
 
@@ -947,8 +947,8 @@ Public Class InventoryDetailList
 
         ' Both bounds on DateReceived are inclusive. They are added before DBFind so that its
         ' query includes them.
-        db.AddSelectParameter("DateReceived", EndDate, SearchParameter.ParamTestEnum.ParamTestDateBeforeOrOn)
-        db.AddSelectParameter("DateReceived", StartDate, SearchParameter.ParamTestEnum.ParamTestDateOnOrAfter)
+        db.AddSelectParameter("DateReceived", EndDate, SearchParameter.ParamTestEnum.LessThanOrEqual)
+        db.AddSelectParameter("DateReceived", StartDate, SearchParameter.ParamTestEnum.GreaterThanOrEqual)
 
         Me.DBFind(ClearRecords, type, Value)
 

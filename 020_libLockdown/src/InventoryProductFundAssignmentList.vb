@@ -103,7 +103,7 @@ Public Class InventoryProductFundAssignmentList
 
 #Region " Standard Code "
 
-    Default Overloads Protected Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
+    Overloads Protected Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
         Get
             Return Item(index)
         End Get

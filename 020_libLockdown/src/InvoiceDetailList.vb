@@ -1028,31 +1028,31 @@ Public Class InvoiceDetailList
         Select Case Type
             Case DBFindEnum.ByID
                 db.AddSelectParameter("InvoiceDetailID", Value)
-                db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.Is_Not_Null, SearchParameter.OrderCriteriaEnum.Ascending)
+                db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.NotNull, SearchParameter.OrderCriteriaEnum.Ascending)
 
                 db.DBSelectQuery(True, _ds, dataadapter)
             Case DBFindEnum.ByInvoiceID
                 'setup select parameters
-                db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.Is_Not_Null, SearchParameter.OrderCriteriaEnum.Ascending)
+                db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.NotNull, SearchParameter.OrderCriteriaEnum.Ascending)
 
                 'do the select query
                 db.DBSelectQuery(ClearRecords, _ds, dataadapter, "InvoiceID", Value)
             Case DBFindEnum.ByInvoiceIDList
                 'setup select parameters
-                db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.Is_Not_Null, SearchParameter.OrderCriteriaEnum.Ascending)
+                db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.NotNull, SearchParameter.OrderCriteriaEnum.Ascending)
 
                 'do the select query
-                db.DBSelectQuery(ClearRecords, _ds, dataadapter, "InvoiceID", Value, SearchParameter.ParamTestEnum.In_List)
+                db.DBSelectQuery(ClearRecords, _ds, dataadapter, "InvoiceID", Value, SearchParameter.ParamTestEnum.InList)
 
             Case DBFindEnum.ByCreditInvoiceID
                 'setup select parameters
-                db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.Is_Not_Null, SearchParameter.OrderCriteriaEnum.Ascending)
+                db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.NotNull, SearchParameter.OrderCriteriaEnum.Ascending)
 
                 'do the select query
                 db.DBSelectQuery(ClearRecords, _ds, dataadapter, "CreditInvoiceID", Value)
             Case DBFindEnum.ByOrderingEntity
                 'setup select parameters
-                db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.Is_Not_Null, SearchParameter.OrderCriteriaEnum.Ascending)
+                db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.NotNull, SearchParameter.OrderCriteriaEnum.Ascending)
                 If _InvoiceID > 0 Then
                     db.AddSelectParameter("InvoiceID", _InvoiceID)
                 End If
@@ -1062,115 +1062,115 @@ Public Class InvoiceDetailList
 
             Case DBFindEnum.ByOrderingEntityNoCredits
                 'setup select parameters
-                db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.Is_Not_Null, SearchParameter.OrderCriteriaEnum.Ascending)
+                db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.NotNull, SearchParameter.OrderCriteriaEnum.Ascending)
                 If _InvoiceID > 0 Then
                     db.AddSelectParameter("InvoiceID", _InvoiceID)
                 End If
 
-                db.AddSelectParameter("QtyShipped", 0, SearchParameter.ParamTestEnum.Greater_Than_Equal)
+                db.AddSelectParameter("QtyShipped", 0, SearchParameter.ParamTestEnum.GreaterThanOrEqual)
                 db.AddSelectParameter("OrderEntityID", Value)
                 db.DBSelectQuery(ClearRecords, _ds, dataadapter)
 
             Case DBFindEnum.BySalesEntity
                 'setup select parameters
-                db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.Is_Not_Null, SearchParameter.OrderCriteriaEnum.Ascending)
+                db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.NotNull, SearchParameter.OrderCriteriaEnum.Ascending)
 
                 'do the select query
                 db.DBSelectQuery(ClearRecords, _ds, dataadapter, "SaleEntityID", Value)
             Case DBFindEnum.OrderEntityPendingCredits
                 'setup select parameters
-                db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.Is_Not_Null, SearchParameter.OrderCriteriaEnum.Ascending)
+                db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.NotNull, SearchParameter.OrderCriteriaEnum.Ascending)
                 db.AddSelectParameter("OrderEntityID", Value)
-                db.AddSelectParameter("QtyPendingCredit", 0, SearchParameter.ParamTestEnum.Greater_Than)
+                db.AddSelectParameter("QtyPendingCredit", 0, SearchParameter.ParamTestEnum.GreaterThan)
 
                 db.DBSelectQuery(ClearRecords, _ds, dataadapter)
             Case DBFindEnum.SaleEntityPendingCredits
                 'setup select parameters
                 db.AddSelectParameter("SaleEntityID", Value)
-                db.AddSelectParameter("QtyPendingCredit", 0, SearchParameter.ParamTestEnum.Greater_Than)
+                db.AddSelectParameter("QtyPendingCredit", 0, SearchParameter.ParamTestEnum.GreaterThan)
 
                 ' Vend orders are read newest first by InvoiceDetailID.
                 If _IsVendOrder Then
                     db.AddSelectParameter("IsVendOrder", 1)
-                    db.AddSelectParameter("InvoiceDetailID", 0, SearchParameter.ParamTestEnum.Is_Not_Null, SearchParameter.OrderCriteriaEnum.Descending)
+                    db.AddSelectParameter("InvoiceDetailID", 0, SearchParameter.ParamTestEnum.NotNull, SearchParameter.OrderCriteriaEnum.Descending)
                     db.DBSelectQuery(ClearRecords, _ds, dataadapter, 1)
                 Else
-                    db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.Is_Not_Null, SearchParameter.OrderCriteriaEnum.Ascending)
+                    db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.NotNull, SearchParameter.OrderCriteriaEnum.Ascending)
                     ' Both IsVendOrder tests belong to select group 1, covering rows where the
                     ' flag is 0 and rows where it is null.
                     db.AddSelectGroup(1)
                     db.AddSelectParameter("IsVendOrder", 0, SearchParameter.ParamTestEnum.Equal, , , 1)
-                    db.AddSelectParameter("IsVendOrder", Nothing, SearchParameter.ParamTestEnum.Is_Null, , , 1)
+                    db.AddSelectParameter("IsVendOrder", Nothing, SearchParameter.ParamTestEnum.Null, , , 1)
                     db.DBSelectQuery(ClearRecords, _ds, dataadapter)
                 End If
             Case DBFindEnum.SaleEntityAndCustomerPendingCredits
                 'setup select parameters
                 db.AddSelectParameter("SaleEntityID", Value)
                 db.AddSelectParameter("CustomerSiteID", Value2)
-                db.AddSelectParameter("QtyPendingCredit", 0, SearchParameter.ParamTestEnum.Greater_Than)
+                db.AddSelectParameter("QtyPendingCredit", 0, SearchParameter.ParamTestEnum.GreaterThan)
 
                 If _IsVendOrder Then
                     db.AddSelectParameter("IsVendOrder", 1)
-                    db.AddSelectParameter("InvoiceDetailID", 0, SearchParameter.ParamTestEnum.Is_Not_Null, SearchParameter.OrderCriteriaEnum.Descending)
+                    db.AddSelectParameter("InvoiceDetailID", 0, SearchParameter.ParamTestEnum.NotNull, SearchParameter.OrderCriteriaEnum.Descending)
                     db.DBSelectQuery(ClearRecords, _ds, dataadapter, 1)
                 Else
-                    db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.Is_Not_Null, SearchParameter.OrderCriteriaEnum.Ascending)
+                    db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.NotNull, SearchParameter.OrderCriteriaEnum.Ascending)
                     db.AddSelectGroup(1)
                     db.AddSelectParameter("IsVendOrder", 0, SearchParameter.ParamTestEnum.Equal, , , 1)
-                    db.AddSelectParameter("IsVendOrder", Nothing, SearchParameter.ParamTestEnum.Is_Null, , , 1)
+                    db.AddSelectParameter("IsVendOrder", Nothing, SearchParameter.ParamTestEnum.Null, , , 1)
                     db.DBSelectQuery(ClearRecords, _ds, dataadapter)
                 End If
             Case DBFindEnum.ByProductIDPurchase
                 'setup select parameters
-                db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.Is_Not_Null, SearchParameter.OrderCriteriaEnum.Ascending)
+                db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.NotNull, SearchParameter.OrderCriteriaEnum.Ascending)
                 db.AddSelectParameter("ProductID", Value)
-                db.AddSelectParameter("DateFinalized", 0, SearchParameter.ParamTestEnum.Is_Not_Null, SearchParameter.OrderCriteriaEnum.Ascending)
+                db.AddSelectParameter("DateFinalized", 0, SearchParameter.ParamTestEnum.NotNull, SearchParameter.OrderCriteriaEnum.Ascending)
 
                 db.DBSelectQuery(ClearRecords, _ds, dataadapter)
             Case DBFindEnum.All
-                db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.Is_Not_Null, SearchParameter.OrderCriteriaEnum.Ascending)
-                db.AddSelectParameter("InvoiceDetailID", 0, SearchParameter.ParamTestEnum.Greater_Than, SearchParameter.OrderCriteriaEnum.Ascending)
+                db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.NotNull, SearchParameter.OrderCriteriaEnum.Ascending)
+                db.AddSelectParameter("InvoiceDetailID", 0, SearchParameter.ParamTestEnum.GreaterThan, SearchParameter.OrderCriteriaEnum.Ascending)
 
                 db.DBSelectQuery(ClearRecords, _ds, dataadapter)
             Case DBFindEnum.AllNoCredits
-                db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.Is_Not_Null, SearchParameter.OrderCriteriaEnum.Ascending)
-                db.AddSelectParameter("QtyShipped", 0, SearchParameter.ParamTestEnum.Greater_Than)
+                db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.NotNull, SearchParameter.OrderCriteriaEnum.Ascending)
+                db.AddSelectParameter("QtyShipped", 0, SearchParameter.ParamTestEnum.GreaterThan)
 
                 db.DBSelectQuery(ClearRecords, _ds, dataadapter)
             Case DBFindEnum.SaleEntityRemainingOrders
                 'setup select parameters
-                db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.Is_Not_Null, SearchParameter.OrderCriteriaEnum.Ascending)
+                db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.NotNull, SearchParameter.OrderCriteriaEnum.Ascending)
                 db.AddSelectParameter("SaleEntityID", Value)
                 db.AddSelectParameter("InvoiceID", Value2)
                 ' Keeps lines that still have shipped units that are neither credited nor pending.
-                db.AddSelectParameter("QtyShipped > (QtyCredited + QtyPendingCredit)", 0, SearchParameter.ParamTestEnum.Free_Clause)
+                db.AddSelectParameter("QtyShipped > (QtyCredited + QtyPendingCredit)", 0, SearchParameter.ParamTestEnum.Passthrough)
                 db.DBSelectQuery(ClearRecords, _ds, dataadapter)
 
             Case DBFindEnum.ByPostingID
                 db.AddJoinParameter("InvoiceDetails.InvoiceID", "Invoices.InvoiceID")
                 db.AddSelectParameter("Invoices.PostingID", Value)
-                db.AddSelectParameter("InvoiceDetails.OrderEntityID", 0, SearchParameter.ParamTestEnum.Is_Not_Null, SearchParameter.OrderCriteriaEnum.Ascending)
-                db.AddSelectParameter("InvoiceDetails.RemoteEntityID", 0, SearchParameter.ParamTestEnum.Is_Not_Null, SearchParameter.OrderCriteriaEnum.Ascending)
+                db.AddSelectParameter("InvoiceDetails.OrderEntityID", 0, SearchParameter.ParamTestEnum.NotNull, SearchParameter.OrderCriteriaEnum.Ascending)
+                db.AddSelectParameter("InvoiceDetails.RemoteEntityID", 0, SearchParameter.ParamTestEnum.NotNull, SearchParameter.OrderCriteriaEnum.Ascending)
 
                 db.DBSelectQuery(ClearRecords, _ds, dataadapter)
             Case DBFindEnum.ByInvoiceIDGroupAndPrintPriority
                 db.AddJoinParameter("InvoiceDetails.ProductGroupID", "ProductGroups.GroupID")
-                db.AddSelectParameter("ProductGroups.PrintPriority", "", SearchParameter.ParamTestEnum.Is_Not_Null, SearchParameter.OrderCriteriaEnum.Ascending)
-                db.AddSelectParameter("InvoiceDetails.ProductOrderCode", 0, SearchParameter.ParamTestEnum.Is_Not_Null, SearchParameter.OrderCriteriaEnum.Ascending)
+                db.AddSelectParameter("ProductGroups.PrintPriority", "", SearchParameter.ParamTestEnum.NotNull, SearchParameter.OrderCriteriaEnum.Ascending)
+                db.AddSelectParameter("InvoiceDetails.ProductOrderCode", 0, SearchParameter.ParamTestEnum.NotNull, SearchParameter.OrderCriteriaEnum.Ascending)
                 db.DBSelectQuery(ClearRecords, _ds, dataadapter, "InvoiceDetails.InvoiceID", Value)
             Case DBFindEnum.ByPostingIDGroupAndPrintPriority
                 db.AddJoinParameter("InvoiceDetails.InvoiceID", "Invoices.InvoiceID")
                 db.AddJoinParameter("InvoiceDetails.ProductGroupID", "ProductGroups.GroupID")
-                db.AddSelectParameter("ProductGroups.PrintPriority", "", SearchParameter.ParamTestEnum.Is_Not_Null, SearchParameter.OrderCriteriaEnum.Ascending)
-                db.AddSelectParameter("InvoiceDetails.ProductOrderCode", 0, SearchParameter.ParamTestEnum.Is_Not_Null, SearchParameter.OrderCriteriaEnum.Ascending)
+                db.AddSelectParameter("ProductGroups.PrintPriority", "", SearchParameter.ParamTestEnum.NotNull, SearchParameter.OrderCriteriaEnum.Ascending)
+                db.AddSelectParameter("InvoiceDetails.ProductOrderCode", 0, SearchParameter.ParamTestEnum.NotNull, SearchParameter.OrderCriteriaEnum.Ascending)
                 db.DBSelectQuery(ClearRecords, _ds, dataadapter, "Invoices.PostingID", Value)
             Case DBFindEnum.ByInvoiceIDAndOrderEntityID
-                db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.Is_Not_Null, SearchParameter.OrderCriteriaEnum.Ascending)
+                db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.NotNull, SearchParameter.OrderCriteriaEnum.Ascending)
                 db.AddSelectParameter("OrderEntityID", Value2)
                 db.DBSelectQuery(ClearRecords, _ds, dataadapter, "InvoiceID", Value)
             Case DBFindEnum.ByInvoiceIDListAndProductCode
                 ' getting records for all those invoices specified by a comma delimited BeginInvoiceID, EndInvoiceID and for credits
-                db.AddSelectParameter("InvoiceID", Value, SearchParameter.ParamTestEnum.In_List, SearchParameter.OrderCriteriaEnum.Ascending)  'contains BeginInvoiceID, EndInvoiceID list and the invoice id's connected to any credits.
+                db.AddSelectParameter("InvoiceID", Value, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.Ascending)  'contains BeginInvoiceID, EndInvoiceID list and the invoice id's connected to any credits.
                 db.AddSelectParameter("ProductOrderCode", Value2)
                 db.DBSelectQuery(ClearRecords, _ds, dataadapter)
             Case DBFindEnum.ByPostingIDNotWebOrder
@@ -1202,7 +1202,7 @@ Public Class InvoiceDetailList
         If _InvoiceID > 0 Then
             db.AddSelectParameter("InvoiceID", _InvoiceID)
         End If
-        db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.Is_Not_Null, SearchParameter.OrderCriteriaEnum.Ascending)
+        db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.NotNull, SearchParameter.OrderCriteriaEnum.Ascending)
 
         'set the select parameters based on the selection type
         Select Case Type
@@ -1235,12 +1235,12 @@ Public Class InvoiceDetailList
         If Not BankAccountList Is Nothing Then
             If BankAccountList.Count > 0 Then
                 ' Limits the rows to invoices booked to the listed bank accounts.
-                db.AddSelectParameter(" InvoiceID IN (SELECT InvoiceID FROM Invoices where BankAccountID IN " & BankAccountList.MakeBankAccountListString & ")", 0, SearchParameter.ParamTestEnum.Free_Clause)
+                db.AddSelectParameter(" InvoiceID IN (SELECT InvoiceID FROM Invoices where BankAccountID IN " & BankAccountList.MakeBankAccountListString & ")", 0, SearchParameter.ParamTestEnum.Passthrough)
             End If
         End If
 
-        db.AddSelectParameter("DateFinalized", EndDate, SearchParameter.ParamTestEnum.Less_Than_Equal)
-        db.AddSelectParameter("DateFinalized", StartDate, SearchParameter.ParamTestEnum.Greater_Than_Equal)
+        db.AddSelectParameter("DateFinalized", EndDate, SearchParameter.ParamTestEnum.LessThanOrEqual)
+        db.AddSelectParameter("DateFinalized", StartDate, SearchParameter.ParamTestEnum.GreaterThanOrEqual)
 
         DBFind(ClearRecords, type, Value)
     End Function

@@ -121,7 +121,7 @@ Public Class InvoiceList
         Dim iReturn As Integer
         Select Case Type
             Case DBCountEnum.WithCommissionPercent
-                db.AddSelectParameter("CommissionPercent", 0, clDatabase.SearchParameter.ParamTestEnum.ParameterValueGreaterThan)
+                db.AddSelectParameter("CommissionPercent", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThan)
                 iReturn = db.DBCountQuery(da, "InvoiceID")
         End Select
         Return iReturn
@@ -143,46 +143,46 @@ Public Class InvoiceList
 
             Select Case Type
                 Case DBFindEnum.AllReferenceRange
-                    db.AddSelectParameter("Reference", Value1, clDatabase.SearchParameter.ParamTestEnum.ParameterValueGreaterThanEqual)
-                    db.AddSelectParameter("Reference", Value2, clDatabase.SearchParameter.ParamTestEnum.ParameterValueLessThanEqual)
+                    db.AddSelectParameter("Reference", Value1, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual)
+                    db.AddSelectParameter("Reference", Value2, clDatabase.SearchParameter.ParamTestEnum.LessThanOrEqual)
                     db.DBSelectQuery(True, _ds, da)
                 Case DBFindEnum.AllowanceAndWebPackOrdersAndCreditsByPostingIDListAndReference
-                    db.AddSelectParameter("Invoices.PostingID", Value1, clDatabase.SearchParameter.ParamTestEnum.ParameterInList)
-                    db.AddSelectParameter("Invoices.Reference", Value2, clDatabase.SearchParameter.ParamTestEnum.ParameterValueEqual)
-                    db.AddSelectParameter("Invoices.IsCollect", True, clDatabase.SearchParameter.ParamTestEnum.ParameterValueEqual)
+                    db.AddSelectParameter("Invoices.PostingID", Value1, clDatabase.SearchParameter.ParamTestEnum.InList)
+                    db.AddSelectParameter("Invoices.Reference", Value2, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                    db.AddSelectParameter("Invoices.IsCollect", True, clDatabase.SearchParameter.ParamTestEnum.Equal)
                     db.DBSelectQuery(True, _ds, da)
                 Case DBFindEnum.WebOrdersByPostingIDListAndReference
-                    db.AddSelectParameter("Invoices.PostingID", Value1, clDatabase.SearchParameter.ParamTestEnum.ParameterInList)
-                    db.AddSelectParameter("Invoices.Reference", Value2, clDatabase.SearchParameter.ParamTestEnum.ParameterValueEqual)
-                    db.AddSelectParameter("Invoices.IsCollect", True, clDatabase.SearchParameter.ParamTestEnum.ParameterValueEqual)
-                    db.AddSelectParameter("Invoices.IsCredit", False, clDatabase.SearchParameter.ParamTestEnum.ParameterValueEqual)
+                    db.AddSelectParameter("Invoices.PostingID", Value1, clDatabase.SearchParameter.ParamTestEnum.InList)
+                    db.AddSelectParameter("Invoices.Reference", Value2, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                    db.AddSelectParameter("Invoices.IsCollect", True, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                    db.AddSelectParameter("Invoices.IsCredit", False, clDatabase.SearchParameter.ParamTestEnum.Equal)
                     ' An invoice matches if any of its detail lines is a web order. An invoice
                     ' with both kinds of line is also found by
                     ' AllowanceOrdersByPostingIDListAndReference.
-                    db.AddSelectParameter("InvoiceID IN (SELECT InvoiceID From InvoiceDetails WHERE IsWebOrder = 1)", 0, clDatabase.SearchParameter.ParamTestEnum.ParameterStringOnly)
+                    db.AddSelectParameter("InvoiceID IN (SELECT InvoiceID From InvoiceDetails WHERE IsWebOrder = 1)", 0, clDatabase.SearchParameter.ParamTestEnum.Passthrough)
                     db.DBSelectQuery(True, _ds, da)
                 Case DBFindEnum.AllowanceOrdersByPostingIDListAndReference
-                    db.AddSelectParameter("Invoices.PostingID", Value1, clDatabase.SearchParameter.ParamTestEnum.ParameterInList)
-                    db.AddSelectParameter("Invoices.Reference", Value2, clDatabase.SearchParameter.ParamTestEnum.ParameterValueEqual)
-                    db.AddSelectParameter("Invoices.IsCollect", True, clDatabase.SearchParameter.ParamTestEnum.ParameterValueEqual)
-                    db.AddSelectParameter("Invoices.IsCredit", False, clDatabase.SearchParameter.ParamTestEnum.ParameterValueEqual)
+                    db.AddSelectParameter("Invoices.PostingID", Value1, clDatabase.SearchParameter.ParamTestEnum.InList)
+                    db.AddSelectParameter("Invoices.Reference", Value2, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                    db.AddSelectParameter("Invoices.IsCollect", True, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                    db.AddSelectParameter("Invoices.IsCredit", False, clDatabase.SearchParameter.ParamTestEnum.Equal)
                     ' An invoice matches if any of its detail lines has IsWebOrder 0.
-                    db.AddSelectParameter("InvoiceID IN (SELECT InvoiceID From InvoiceDetails WHERE IsWebOrder = 0)", 0, clDatabase.SearchParameter.ParamTestEnum.ParameterStringOnly)
+                    db.AddSelectParameter("InvoiceID IN (SELECT InvoiceID From InvoiceDetails WHERE IsWebOrder = 0)", 0, clDatabase.SearchParameter.ParamTestEnum.Passthrough)
                     db.DBSelectQuery(True, _ds, da)
                 Case DBFindEnum.AllowanceAndWebCreditsByPostingIDListAndReference
-                    db.AddSelectParameter("Invoices.PostingID", Value1, clDatabase.SearchParameter.ParamTestEnum.ParameterInList)
-                    db.AddSelectParameter("Invoices.Reference", Value2, clDatabase.SearchParameter.ParamTestEnum.ParameterValueEqual)
-                    db.AddSelectParameter("Invoices.IsCollect", True, clDatabase.SearchParameter.ParamTestEnum.ParameterValueEqual)
-                    db.AddSelectParameter("Invoices.IsCredit", True, clDatabase.SearchParameter.ParamTestEnum.ParameterValueEqual)
+                    db.AddSelectParameter("Invoices.PostingID", Value1, clDatabase.SearchParameter.ParamTestEnum.InList)
+                    db.AddSelectParameter("Invoices.Reference", Value2, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                    db.AddSelectParameter("Invoices.IsCollect", True, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                    db.AddSelectParameter("Invoices.IsCredit", True, clDatabase.SearchParameter.ParamTestEnum.Equal)
                     db.DBSelectQuery(True, _ds, da)
                 Case DBFindEnum.AllNonCollectAfterInvoiceDateWithProductCode
                     ' Value1 is the date and Value2 the product code. The date is written
                     ' month-day-year in the subquery, and Value2 goes through CLng first.
-                    db.AddSelectParameter(" InvoiceID IN (SELECT DISTINCT InvoiceID FROM InvoiceDetails WHERE CreditInvoiceID < 1 AND ProductOrderCode = " & CLng(Value2) & " AND DateFinalized > '" & CType(Value1, Date).ToString("MM-dd-yyyy") & "') ", 0, clDatabase.SearchParameter.ParamTestEnum.ParameterStringOnly)
+                    db.AddSelectParameter(" InvoiceID IN (SELECT DISTINCT InvoiceID FROM InvoiceDetails WHERE CreditInvoiceID < 1 AND ProductOrderCode = " & CLng(Value2) & " AND DateFinalized > '" & CType(Value1, Date).ToString("MM-dd-yyyy") & "') ", 0, clDatabase.SearchParameter.ParamTestEnum.Passthrough)
                     ' DateFinalized not equal to 0 also carries an ascending order by
                     ' DateFinalized. IsCollect 0 keeps only non-collect invoices.
-                    db.AddSelectParameter("DateFinalized", "0", clDatabase.SearchParameter.ParamTestEnum.ParameterValueNotEqual, clDatabase.SearchParameter.OrderCriteriaEnum.ParamOrderBy)
-                    db.AddSelectParameter("IsCollect", 0, clDatabase.SearchParameter.ParamTestEnum.ParameterValueEqual)
+                    db.AddSelectParameter("DateFinalized", "0", clDatabase.SearchParameter.ParamTestEnum.NotEqual, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
+                    db.AddSelectParameter("IsCollect", 0, clDatabase.SearchParameter.ParamTestEnum.Equal)
                     db.DBSelectQuery(True, _ds, da)
             End Select
         End If
@@ -198,8 +198,8 @@ Public Class InvoiceList
     ''' </summary>
     Public Overloads Function DBFind(ByVal type As DBFindEnum, ByVal Value As Object, ByVal StartDate As DateTime, ByVal EndDate As DateTime, ByVal AddBankAccountRestriction As Boolean) As Object
         Dim db As clDatabase.Database = GlobalSettings.Database
-        db.AddSelectParameter("DateFinalized", EndDate, clDatabase.SearchParameter.ParamTestEnum.ParameterValueLessThanEqual)
-        db.AddSelectParameter("DateFinalized", StartDate, clDatabase.SearchParameter.ParamTestEnum.ParameterValueGreaterThanEqual)
+        db.AddSelectParameter("DateFinalized", EndDate, clDatabase.SearchParameter.ParamTestEnum.LessThanOrEqual)
+        db.AddSelectParameter("DateFinalized", StartDate, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual)
         Dim Val As Object = DBFind(type, Value, AddBankAccountRestriction)
     End Function
 
@@ -224,7 +224,7 @@ Public Class InvoiceList
         ' Added before the type switch so the bank account limit combines with whichever search
         ' runs. A row passes when its account has AllowedUserID 0, or equals the current user's
         ' ID, or is one of the groups that user is assigned to.
-        If AddBankAccountRestriction Then db.AddSelectParameter(" BankAccountID IN (SELECT BankAccountID FROM BankAccounts WHERE AllowedUserID = 0 OR AllowedUserID = " & GlobalSettings.CurrentUser.UserID & " OR AllowedUserID IN (SELECT GroupID FROM UserGroupAssignments WHERE UserID = " & GlobalSettings.CurrentUser.UserID.ToString & "))", 0, clDatabase.SearchParameter.ParamTestEnum.ParameterStringOnly)
+        If AddBankAccountRestriction Then db.AddSelectParameter(" BankAccountID IN (SELECT BankAccountID FROM BankAccounts WHERE AllowedUserID = 0 OR AllowedUserID = " & GlobalSettings.CurrentUser.UserID & " OR AllowedUserID IN (SELECT GroupID FROM UserGroupAssignments WHERE UserID = " & GlobalSettings.CurrentUser.UserID.ToString & "))", 0, clDatabase.SearchParameter.ParamTestEnum.Passthrough)
         Select Case Type
             Case DBFindEnum.ByTransactionID
                 db.AddJoinParameter("Invoices.InvoiceID", "Transactions.InvoiceID")
@@ -256,10 +256,10 @@ Public Class InvoiceList
                 db.AddSelectParameter("IsFinalized", "0")
                 ' The final argument 1 puts both IsVending tests in group 1, which is OR-ed, so
                 ' rows with IsVending 0 or NULL both count as not vending.
-                db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.LogicalOr)
-                db.AddSelectParameter("IsVending", 0, clDatabase.SearchParameter.ParamTestEnum.ParameterValueEqual, 0, False, 1)
+                db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                db.AddSelectParameter("IsVending", 0, clDatabase.SearchParameter.ParamTestEnum.Equal, 0, False, 1)
 
-                db.AddSelectParameter("IsVending", Nothing, clDatabase.SearchParameter.ParamTestEnum.ParameterIsNull, 0, False, 1)
+                db.AddSelectParameter("IsVending", Nothing, clDatabase.SearchParameter.ParamTestEnum.Null, 0, False, 1)
 
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.AllFinalized
@@ -268,10 +268,10 @@ Public Class InvoiceList
             Case DBFindEnum.All
                 ' InvoiceID >= 0 leaves out rows with negative IDs and carries the ascending order
                 ' by InvoiceID.
-                db.AddSelectParameter("InvoiceID", 0, clDatabase.SearchParameter.ParamTestEnum.ParameterValueGreaterThanEqual, clDatabase.SearchParameter.OrderCriteriaEnum.ParamOrderBy)
+                db.AddSelectParameter("InvoiceID", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.AllByCustomerSiteID
-                db.AddSelectParameter("InvoiceID", 0, clDatabase.SearchParameter.ParamTestEnum.ParameterValueGreaterThanEqual)
+                db.AddSelectParameter("InvoiceID", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual)
                 db.AddSelectParameter("CustomerSiteID", Value)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.ByInvoiceID
@@ -287,20 +287,20 @@ Public Class InvoiceList
             Case DBFindEnum.OrdersFinalizedWithEntity
                 ' Only detail lines with CreditInvoiceID below 1 count. Results are sorted by
                 ' DateFinalized, newest first.
-                db.AddSelectParameter(" InvoiceID IN (SELECT DISTINCT InvoiceID FROM InvoiceDetails WHERE IsFinalized = 1 AND CreditInvoiceID < 1 AND OrderEntityID = " & CLng(Value) & ") ", 0, clDatabase.SearchParameter.ParamTestEnum.ParameterStringOnly)
-                db.AddSelectParameter("DateFinalized", "0", clDatabase.SearchParameter.ParamTestEnum.ParameterValueNotEqual, clDatabase.SearchParameter.OrderCriteriaEnum.ParamOrderByDesc)
+                db.AddSelectParameter(" InvoiceID IN (SELECT DISTINCT InvoiceID FROM InvoiceDetails WHERE IsFinalized = 1 AND CreditInvoiceID < 1 AND OrderEntityID = " & CLng(Value) & ") ", 0, clDatabase.SearchParameter.ParamTestEnum.Passthrough)
+                db.AddSelectParameter("DateFinalized", "0", clDatabase.SearchParameter.ParamTestEnum.NotEqual, clDatabase.SearchParameter.OrderCriteriaEnum.Descending)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.OrdersWithEntity
-                db.AddSelectParameter(" InvoiceID IN (SELECT DISTINCT InvoiceID FROM InvoiceDetails WHERE CreditInvoiceID < 1 AND OrderEntityID = " & CLng(Value) & ") ", 0, clDatabase.SearchParameter.ParamTestEnum.ParameterStringOnly)
-                db.AddSelectParameter("DateFinalized", "0", clDatabase.SearchParameter.ParamTestEnum.ParameterValueNotEqual, clDatabase.SearchParameter.OrderCriteriaEnum.ParamOrderByDesc)
+                db.AddSelectParameter(" InvoiceID IN (SELECT DISTINCT InvoiceID FROM InvoiceDetails WHERE CreditInvoiceID < 1 AND OrderEntityID = " & CLng(Value) & ") ", 0, clDatabase.SearchParameter.ParamTestEnum.Passthrough)
+                db.AddSelectParameter("DateFinalized", "0", clDatabase.SearchParameter.ParamTestEnum.NotEqual, clDatabase.SearchParameter.OrderCriteriaEnum.Descending)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.OrdersandCreditsFinalizedWithEntity
-                db.AddSelectParameter(" InvoiceID IN (SELECT DISTINCT InvoiceID FROM InvoiceDetails WHERE IsFinalized = 1 AND OrderEntityID = " & CLng(Value) & ") ", 0, clDatabase.SearchParameter.ParamTestEnum.ParameterStringOnly)
-                db.AddSelectParameter("DateFinalized", "0", clDatabase.SearchParameter.ParamTestEnum.ParameterValueNotEqual, clDatabase.SearchParameter.OrderCriteriaEnum.ParamOrderByDesc)
+                db.AddSelectParameter(" InvoiceID IN (SELECT DISTINCT InvoiceID FROM InvoiceDetails WHERE IsFinalized = 1 AND OrderEntityID = " & CLng(Value) & ") ", 0, clDatabase.SearchParameter.ParamTestEnum.Passthrough)
+                db.AddSelectParameter("DateFinalized", "0", clDatabase.SearchParameter.ParamTestEnum.NotEqual, clDatabase.SearchParameter.OrderCriteriaEnum.Descending)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.OrdersandCreditsWithEntity
-                db.AddSelectParameter(" InvoiceID IN (SELECT DISTINCT InvoiceID FROM InvoiceDetails WHERE OrderEntityID = " & CLng(Value) & ") ", 0, clDatabase.SearchParameter.ParamTestEnum.ParameterStringOnly)
-                db.AddSelectParameter("DateFinalized", "0", clDatabase.SearchParameter.ParamTestEnum.ParameterValueNotEqual, clDatabase.SearchParameter.OrderCriteriaEnum.ParamOrderByDesc)
+                db.AddSelectParameter(" InvoiceID IN (SELECT DISTINCT InvoiceID FROM InvoiceDetails WHERE OrderEntityID = " & CLng(Value) & ") ", 0, clDatabase.SearchParameter.ParamTestEnum.Passthrough)
+                db.AddSelectParameter("DateFinalized", "0", clDatabase.SearchParameter.ParamTestEnum.NotEqual, clDatabase.SearchParameter.OrderCriteriaEnum.Descending)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.ByReference
                 db.DBSelectQuery(ClearRecords, _ds, da, "Reference", Value)
@@ -312,9 +312,9 @@ Public Class InvoiceList
                 db.AddSelectParameter("IsFinalized", 0)
                 db.AddSelectParameter("CustomerSiteID", Value)
                 'NOT Vending
-                db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.LogicalOr)
-                db.AddSelectParameter("IsVending", 0, clDatabase.SearchParameter.ParamTestEnum.ParameterValueEqual, 0, False, 1)
-                db.AddSelectParameter("IsVending", Nothing, clDatabase.SearchParameter.ParamTestEnum.ParameterIsNull, 0, False, 1)
+                db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                db.AddSelectParameter("IsVending", 0, clDatabase.SearchParameter.ParamTestEnum.Equal, 0, False, 1)
+                db.AddSelectParameter("IsVending", Nothing, clDatabase.SearchParameter.ParamTestEnum.Null, 0, False, 1)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.AllVendingOrdersNoCreditNotFinalizedWithCustomerSiteID
                 db.AddSelectParameter("IsFinalized", 0)
@@ -331,30 +331,30 @@ Public Class InvoiceList
             Case DBFindEnum.ByMultipleInvoiceIDs
                 ' The value is rebuilt by ToInvoiceIDList rather than inserted as given, so only
                 ' parsed numbers reach the IN clause.
-                db.AddSelectParameter("InvoiceID IN (" & ToInvoiceIDList(Value) & ")", 0, clDatabase.SearchParameter.ParamTestEnum.ParameterStringOnly, 0)
+                db.AddSelectParameter("InvoiceID IN (" & ToInvoiceIDList(Value) & ")", 0, clDatabase.SearchParameter.ParamTestEnum.Passthrough, 0)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.ByInvoiceIDList
-                db.AddSelectParameter("InvoiceID", Value, clDatabase.SearchParameter.ParamTestEnum.ParameterInList, 0)
+                db.AddSelectParameter("InvoiceID", Value, clDatabase.SearchParameter.ParamTestEnum.InList, 0)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.LatestOrder
                 ' Sorted by DateFinalized newest first, so the first row loaded is the latest
                 ' order.
-                db.AddSelectParameter("DateFinalized", 0, clDatabase.SearchParameter.ParamTestEnum.ParameterValueNotEqual, clDatabase.SearchParameter.OrderCriteriaEnum.ParamOrderByDesc)
-                db.DBSelectQuery(ClearRecords, _ds, da, "IsCredit", "0", clDatabase.SearchParameter.ParamTestEnum.ParameterValueEqual, 1)
+                db.AddSelectParameter("DateFinalized", 0, clDatabase.SearchParameter.ParamTestEnum.NotEqual, clDatabase.SearchParameter.OrderCriteriaEnum.Descending)
+                db.DBSelectQuery(ClearRecords, _ds, da, "IsCredit", "0", clDatabase.SearchParameter.ParamTestEnum.Equal, 1)
             Case DBFindEnum.LatestOrderAndTotalGreaterThanZero
                 ' Orders with a zero or negative TotalAmount are left out before the newest-first
                 ' sort.
-                db.AddSelectParameter("TotalAmount", 0, clDatabase.SearchParameter.ParamTestEnum.ParameterValueGreaterThan)
-                db.AddSelectParameter("DateFinalized", 0, clDatabase.SearchParameter.ParamTestEnum.ParameterValueNotEqual, clDatabase.SearchParameter.OrderCriteriaEnum.ParamOrderByDesc)
-                db.DBSelectQuery(ClearRecords, _ds, da, "IsCredit", "0", clDatabase.SearchParameter.ParamTestEnum.ParameterValueEqual, 1)
+                db.AddSelectParameter("TotalAmount", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThan)
+                db.AddSelectParameter("DateFinalized", 0, clDatabase.SearchParameter.ParamTestEnum.NotEqual, clDatabase.SearchParameter.OrderCriteriaEnum.Descending)
+                db.DBSelectQuery(ClearRecords, _ds, da, "IsCredit", "0", clDatabase.SearchParameter.ParamTestEnum.Equal, 1)
             Case DBFindEnum.LastestOrderForCustomer
-                db.AddSelectParameter("DateFinalized", 0, clDatabase.SearchParameter.ParamTestEnum.ParameterValueNotEqual, clDatabase.SearchParameter.OrderCriteriaEnum.ParamOrderByDesc)
+                db.AddSelectParameter("DateFinalized", 0, clDatabase.SearchParameter.ParamTestEnum.NotEqual, clDatabase.SearchParameter.OrderCriteriaEnum.Descending)
                 db.AddSelectParameter("CustomerSiteID", Value)
-                db.DBSelectQuery(ClearRecords, _ds, da, "IsCredit", "0", clDatabase.SearchParameter.ParamTestEnum.ParameterValueEqual, 1)
+                db.DBSelectQuery(ClearRecords, _ds, da, "IsCredit", "0", clDatabase.SearchParameter.ParamTestEnum.Equal, 1)
             Case DBFindEnum.OrdersForCreditInvoiceID
                 ' Loads the invoices whose IDs appear as CreditInvoiceID on the detail lines of
                 ' the given invoice.
-                db.AddSelectParameter("InvoiceID IN (SELECT CreditInvoiceID From InvoiceDetails WHERE InvoiceID = " & CLng(Value) & ")", 0, clDatabase.SearchParameter.ParamTestEnum.ParameterStringOnly, 0)
+                db.AddSelectParameter("InvoiceID IN (SELECT CreditInvoiceID From InvoiceDetails WHERE InvoiceID = " & CLng(Value) & ")", 0, clDatabase.SearchParameter.ParamTestEnum.Passthrough, 0)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.ByPostingID
                 db.AddSelectParameter("PostingID", Value)
@@ -363,30 +363,30 @@ Public Class InvoiceList
                 ' Unlike the ListAndReference variants, this filters through a join on detail
                 ' lines rather than an IN subquery.
                 db.AddJoinParameter("Invoices.InvoiceID", "InvoiceDetails.InvoiceID")
-                db.AddSelectParameter("Invoices.PostingID", Value, clDatabase.SearchParameter.ParamTestEnum.ParameterInList)
-                db.AddSelectParameter("Invoices.IsCollect", True, clDatabase.SearchParameter.ParamTestEnum.ParameterValueEqual)
-                db.AddSelectParameter("Invoices.IsCredit", False, clDatabase.SearchParameter.ParamTestEnum.ParameterValueEqual)
-                db.AddSelectParameter("InvoiceDetails.IsWebOrder", True, clDatabase.SearchParameter.ParamTestEnum.ParameterValueEqual)
+                db.AddSelectParameter("Invoices.PostingID", Value, clDatabase.SearchParameter.ParamTestEnum.InList)
+                db.AddSelectParameter("Invoices.IsCollect", True, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("Invoices.IsCredit", False, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("InvoiceDetails.IsWebOrder", True, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.AllowancesByPostingIDList
                 db.AddJoinParameter("Invoices.InvoiceID", "InvoiceDetails.InvoiceID")
-                db.AddSelectParameter("Invoices.PostingID", Value, clDatabase.SearchParameter.ParamTestEnum.ParameterInList)
-                db.AddSelectParameter("Invoices.IsCollect", True, clDatabase.SearchParameter.ParamTestEnum.ParameterValueEqual)
-                db.AddSelectParameter("Invoices.IsCredit", False, clDatabase.SearchParameter.ParamTestEnum.ParameterValueEqual)
-                db.AddSelectParameter("InvoiceDetails.IsWebOrder", False, clDatabase.SearchParameter.ParamTestEnum.ParameterValueEqual)
+                db.AddSelectParameter("Invoices.PostingID", Value, clDatabase.SearchParameter.ParamTestEnum.InList)
+                db.AddSelectParameter("Invoices.IsCollect", True, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("Invoices.IsCredit", False, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("InvoiceDetails.IsWebOrder", False, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.AllowanceAndWebPackOrdersAndCreditsByPostingIDList
-                db.AddSelectParameter("Invoices.PostingID", Value, clDatabase.SearchParameter.ParamTestEnum.ParameterInList)
-                db.AddSelectParameter("Invoices.IsCollect", True, clDatabase.SearchParameter.ParamTestEnum.ParameterValueEqual)
+                db.AddSelectParameter("Invoices.PostingID", Value, clDatabase.SearchParameter.ParamTestEnum.InList)
+                db.AddSelectParameter("Invoices.IsCollect", True, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.AllowanceAndWebPackCreditsByPostingIDList
-                db.AddSelectParameter("Invoices.PostingID", Value, clDatabase.SearchParameter.ParamTestEnum.ParameterInList)
-                db.AddSelectParameter("Invoices.IsCollect", True, clDatabase.SearchParameter.ParamTestEnum.ParameterValueEqual)
-                db.AddSelectParameter("Invoices.IsCredit", True, clDatabase.SearchParameter.ParamTestEnum.ParameterValueEqual)
+                db.AddSelectParameter("Invoices.PostingID", Value, clDatabase.SearchParameter.ParamTestEnum.InList)
+                db.AddSelectParameter("Invoices.IsCollect", True, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("Invoices.IsCredit", True, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 db.DBSelectQuery(ClearRecords, _ds, da)
 
             Case DBFindEnum.AllCollectOrders
-                db.AddSelectParameter("Invoices.IsCollect", True, clDatabase.SearchParameter.ParamTestEnum.ParameterValueEqual)
+                db.AddSelectParameter("Invoices.IsCollect", True, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.ByGUID
                 db.AddSelectParameter("Invoices.GUID", Value)

@@ -222,18 +222,18 @@ Public Class JobAssignmentsList
 
         ' These parameters must be added before the inner DBFind issues its query, so they become
         ' part of that same query.
-        db.AddSelectGroup(11, 0, SearchParameterGroup.LogicalOperationEnum.AND_Operator)
+        db.AddSelectGroup(11, 0, SearchParameterGroup.LogicalOperationEnum.AndOperation)
 
-        db.AddSelectGroup(12, 11, SearchParameterGroup.LogicalOperationEnum.OR_Operator)
-        db.AddSelectParameter("DateAssigned", StartDate, SearchParameter.ParamTestEnum.NotLessThan, SearchParameter.OrderCriteriaEnum.None, False, 12)
-        db.AddSelectParameter("DateAssigned", EndDate, SearchParameter.ParamTestEnum.NotGreaterThan, SearchParameter.OrderCriteriaEnum.None, False, 12)
+        db.AddSelectGroup(12, 11, SearchParameterGroup.LogicalOperationEnum.OrOperation)
+        db.AddSelectParameter("DateAssigned", StartDate, SearchParameter.ParamTestEnum.GreaterThanOrEqual, SearchParameter.OrderCriteriaEnum.None, False, 12)
+        db.AddSelectParameter("DateAssigned", EndDate, SearchParameter.ParamTestEnum.LessThanOrEqual, SearchParameter.OrderCriteriaEnum.None, False, 12)
 
-        db.AddSelectGroup(13, 11, SearchParameterGroup.LogicalOperationEnum.OR_Operator)
+        db.AddSelectGroup(13, 11, SearchParameterGroup.LogicalOperationEnum.OrOperation)
         db.AddSelectParameter("DateAssigned", StartDate, SearchParameter.ParamTestEnum.LessThanOrEqual, SearchParameter.OrderCriteriaEnum.None, False, 13)
 
-        db.AddSelectGroup(14, 13, SearchParameterGroup.LogicalOperationEnum.AND_Operator)
+        db.AddSelectGroup(14, 13, SearchParameterGroup.LogicalOperationEnum.AndOperation)
         db.AddSelectParameter("DateTerminated", "1/1/1900", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 14)
-        db.AddSelectParameter("DateTerminated", StartDate, SearchParameter.ParamTestEnum.NotLessThan, SearchParameter.OrderCriteriaEnum.None, False, 14)
+        db.AddSelectParameter("DateTerminated", StartDate, SearchParameter.ParamTestEnum.GreaterThanOrEqual, SearchParameter.OrderCriteriaEnum.None, False, 14)
 
     End Sub
 
@@ -318,7 +318,7 @@ Public Class JobAssignmentsList
                 ' follows the current culture settings. For example, an assignment made 1 Mar with
                 ' DaysUntilPromotion 30 is selected from 31 Mar on.
                 db.AddSelectParameter("JobAssignments.DateAssigned + JobPayGrades.DaysUntilPromotion <= '" & Date.Today.ToShortDateString & "'", _
-                                      0, clDatabase.SearchParameter.ParamTestEnum.CustomStatement, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                                      0, clDatabase.SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, 0)
                 db.DBSelectQuery(ClearRecords, _ds, adapter)
 
             Case DBFindEnum.AllUnpaidByFacilityID
@@ -352,7 +352,7 @@ Public Class JobAssignmentsList
                 db.AddSelectParameter("CreatedStationID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                 ' The test type None adds no filter. DateAssigned is used only to sort the
                 ' results.
-                db.AddSelectParameter("DateAssigned", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("DateAssigned", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
                 db.DBSelectQuery(ClearRecords, _ds, adapter)
 
             Case DBFindEnum.ByStationIDOrderedByResidentThenJob
@@ -361,12 +361,12 @@ Public Class JobAssignmentsList
                 db.AddJoinParameter("JobAssignments.JobPaygradeID", "JobPaygrades.PaygradeID")
                 If FacilityID > 0 Then db.AddSelectParameter("JobAssignments.FacilityID", FacilityID, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                 db.AddSelectParameter("JobAssignments.CreatedStationID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
-                db.AddSelectParameter("Entities.LastName", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
-                db.AddSelectParameter("Entities.SurName", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
-                db.AddSelectParameter("Entities.FirstName", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
-                db.AddSelectParameter("Entities.MiddleName", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("Entities.LastName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("Entities.SurName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("Entities.FirstName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("Entities.MiddleName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
                 ' Within one resident, the newest assignment comes first.
-                db.AddSelectParameter("JobAssignments.JobAssignmentID", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Descending, False, 0)
+                db.AddSelectParameter("JobAssignments.JobAssignmentID", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Descending, False, 0)
                 db.DBSelectQuery(ClearRecords, _ds, adapter)
 
             ' This type is handled only by the overload that takes Value1 and Value2. Called here,
@@ -410,10 +410,10 @@ Public Class JobAssignmentsList
                 db.AddJoinParameter("JobAssignments.EntityID", "Entities.EntityID")
                 ' Value1 is compared with Like, so any wildcards are up to the caller. Value2 must
                 ' be an IN-list string of job IDs.
-                db.AddSelectParameter("Entities.Location1", Value1, clDatabase.SearchParameter.ParamTestEnum.Like, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("Entities.Location1", Value1, clDatabase.SearchParameter.ParamTestEnum.LikeString, SearchParameter.OrderCriteriaEnum.None, False, 0)
                 db.AddSelectParameter("JobID", Value2, clDatabase.SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None, False, 0)
                 db.AddSelectParameter("FacilityID", FacilityID, clDatabase.SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
-                db.AddSelectParameter("Entities.Name", 0, clDatabase.SearchParameter.ParamTestEnum.None, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("Entities.Name", 0, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
 
             Case DBFindEnum.ByIdListAndPaygradeIDList_OrderByJobThenPaygrade
                 db.AddJoinParameter("JobAssignments.JobPayGradeID", "JobPayGrades.PaygradeID")
@@ -425,10 +425,10 @@ Public Class JobAssignmentsList
                 db.AddSelectParameter("JobAssignments.IsActive", True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                 db.AddSelectParameter("JobAssignments.JobID", Value1, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None, False, 0)
                 db.AddSelectParameter("JobAssignments.JobPayGradeID", Value2, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None, False, 0)
-                db.AddSelectParameter("ResidentWorkerJob.Name", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
-                db.AddSelectParameter("JobPayGrades.GradeLevel", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
-                db.AddSelectParameter("Entities.Name", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
-                db.AddSelectParameter("Entities.SSNString", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("ResidentWorkerJob.Name", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("JobPayGrades.GradeLevel", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("Entities.Name", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("Entities.SSNString", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
 
         End Select
 
@@ -712,7 +712,7 @@ Public Class JobAssignmentsList
     ''' The std. item notation. The virtual functions will handle the different data source types
     ''' (locked, data, etc.)
     ''' </summary>
-    Default Protected Overloads Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
+    Protected Overloads Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
         Get
             Return Me.Item(index)
         End Get

@@ -325,23 +325,23 @@ Public Class JobPayGradesList
                 db.AddSelectParameter("JobID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                 db.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
             Case DBFindEnum.JobIDListActive
-                db.AddSelectParameter("JobID", Value, SearchParameter.ParamTestEnum.Contains, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("JobID", Value, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None, False, 0)
                 db.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
             Case DBFindEnum.PayGradeId
                 db.AddSelectParameter("PayGradeID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
             ' Joins to ResidentWorkerJob and keeps active grades of active jobs only. The two
-            ' parameters with ParamTestEnum.None add no condition; they sort by job name, then
+            ' parameters with ParamTestEnum.NoTest add no condition; they sort by job name, then
             ' grade name.
             Case DBFindEnum.JobNamePayGradeName
                 db.AddJoinParameter("JobPayGrades.JobID", "ResidentWorkerJob.JobID")
                 db.AddSelectParameter("JobPayGrades.PayGradeID", 0, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, 0)
                 db.AddSelectParameter("JobPayGrades.IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                 db.AddSelectParameter("ResidentWorkerJob.IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
-                db.AddSelectParameter("ResidentWorkerJob.Name", "", SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
-                db.AddSelectParameter("JobPayGrades.Name", "", SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("ResidentWorkerJob.Name", "", SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("JobPayGrades.Name", "", SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
 
             Case DBFindEnum.PayGradeIDList
-                db.AddSelectParameter("PayGradeID", Value, SearchParameter.ParamTestEnum.Contains, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("PayGradeID", Value, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
         End Select
 
         ' With ClearRecords False, the query results are added alongside the rows already

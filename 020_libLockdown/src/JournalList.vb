@@ -112,8 +112,8 @@ Public Class JournalList
         Dim DB As Database = Globals.GlobalSettings.Database
         Dim retval As Double = 0
         'always add a date parameter
-        DB.AddSelectParameter("DatePosted", StartDate, SearchParameter.ParamTestEnum.GreaterEqual)
-        DB.AddSelectParameter("DatePosted", EndDate, SearchParameter.ParamTestEnum.LesserEqual)
+        DB.AddSelectParameter("DatePosted", StartDate, SearchParameter.ParamTestEnum.GreaterThanOrEqual)
+        DB.AddSelectParameter("DatePosted", EndDate, SearchParameter.ParamTestEnum.LessThanOrEqual)
 
         Select Case Type
             Case DBSumEnum.CRAmount_ByAccountID
@@ -136,21 +136,21 @@ Public Class JournalList
     Public Function DBFind(ByVal ClearRecords As Boolean, ByVal type As DBFindEnum, ByVal Value As Object, ByVal StartDate As Date, ByVal EndDate As Date)
         Dim DB As Database = Globals.GlobalSettings.Database
         'always add a date parameter
-        DB.AddSelectParameter("DatePosted", StartDate, SearchParameter.ParamTestEnum.GreaterEqual)
-        DB.AddSelectParameter("DatePosted", EndDate, SearchParameter.ParamTestEnum.LesserEqual)
+        DB.AddSelectParameter("DatePosted", StartDate, SearchParameter.ParamTestEnum.GreaterThanOrEqual)
+        DB.AddSelectParameter("DatePosted", EndDate, SearchParameter.ParamTestEnum.LessThanOrEqual)
         DBFind(ClearRecords, type, Value)
     End Function
     Public Function DBFind(ByVal type As DBFindEnum, ByVal Value As Object, ByVal StartDate As Date, ByVal EndDate As Date)
         Dim DB As Database = Globals.GlobalSettings.Database
         'always add a date parameter
-        DB.AddSelectParameter("DatePosted", StartDate, SearchParameter.ParamTestEnum.GreaterEqual)
-        DB.AddSelectParameter("DatePosted", EndDate, SearchParameter.ParamTestEnum.LesserEqual)
+        DB.AddSelectParameter("DatePosted", StartDate, SearchParameter.ParamTestEnum.GreaterThanOrEqual)
+        DB.AddSelectParameter("DatePosted", EndDate, SearchParameter.ParamTestEnum.LessThanOrEqual)
         DBFind(True, type, Value)
     End Function
     Public Function DBFind(ByVal type As DBFindEnum, ByVal Value As Object, ByVal StartDate As Date)
         Dim DB As Database = Globals.GlobalSettings.Database
         'always add a date parameter
-        DB.AddSelectParameter("DatePosted", StartDate, SearchParameter.ParamTestEnum.GreaterEqual)
+        DB.AddSelectParameter("DatePosted", StartDate, SearchParameter.ParamTestEnum.GreaterThanOrEqual)
         DBFind(True, type, Value)
     End Function
     Public Function DBFind(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, ByVal Value As Object)
@@ -164,26 +164,26 @@ Public Class JournalList
         Select Case Type
             Case DBFindEnum.ByAccountID
                 DB.AddSelectParameter("AccountID", Value)
-                DB.AddSelectParameter("DatePosted", "0", SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.Descending)
+                DB.AddSelectParameter("DatePosted", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Descending)
                 DB.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.ByEntityID
                 ' This is raw SQL text. SafeID lets only a whole number through, and anything
                 ' else becomes -1.
-                DB.AddSelectParameter(" AccountID IN " & "(SELECT DISTINCT AccountID FROM Accounts WHERE EntityID = " & SafeID(Value) & ") ", 0, SearchParameter.ParamTestEnum.Raw)
+                DB.AddSelectParameter(" AccountID IN " & "(SELECT DISTINCT AccountID FROM Accounts WHERE EntityID = " & SafeID(Value) & ") ", 0, SearchParameter.ParamTestEnum.Passthrough)
                 DB.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.ByTransactionID
                 DB.AddSelectParameter("TransactionID", Value)
                 DB.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.All
                 ' This case always passes True, whatever ClearRecords is.
-                DB.DBSelectQuery(True, _ds, da, "EntryID", 0, SearchParameter.ParamTestEnum.All)
+                DB.DBSelectQuery(True, _ds, da, "EntryID", 0, SearchParameter.ParamTestEnum.NoTest)
             Case DBFindEnum.ByAccountIDInList
                 ' SafeIDList accepts only a parenthesised list such as "(5, -2, 7)". "5,7",
                 ' "()" or any other text becomes "(-1)".
-                DB.AddSelectParameter("AccountID IN " & SafeIDList(Value), 0, SearchParameter.ParamTestEnum.Raw)
+                DB.AddSelectParameter("AccountID IN " & SafeIDList(Value), 0, SearchParameter.ParamTestEnum.Passthrough)
                 DB.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.ByEntityIDList
-                DB.AddSelectParameter(" AccountID IN " & "(SELECT DISTINCT AccountID FROM Accounts WHERE EntityID IN " & SafeIDList(Value) & ") ", 0, SearchParameter.ParamTestEnum.Raw)
+                DB.AddSelectParameter(" AccountID IN " & "(SELECT DISTINCT AccountID FROM Accounts WHERE EntityID IN " & SafeIDList(Value) & ") ", 0, SearchParameter.ParamTestEnum.Passthrough)
                 DB.DBSelectQuery(ClearRecords, _ds, da)
         End Select
     End Function

@@ -86,7 +86,7 @@ Public Class KioskTransactionBondRelationshipList
         Undefinded
     End Enum
 
-    Default Overloads Protected Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
+    Overloads Protected Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
         Get
             Return Item(index)
         End Get

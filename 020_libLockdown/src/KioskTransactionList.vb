@@ -65,28 +65,28 @@ Public Class KioskTransactionList
         Select Case Type
 
             Case DBFindEnum.ByID
-                db.DBSelectQuery(ClearRecords, _ds, da, "KioskTransactionID", Value, clDatabase.SearchParameter.ParamTestEnum.EqualTo)
+                db.DBSelectQuery(ClearRecords, _ds, da, "KioskTransactionID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
             Case DBFindEnum.All
                 ' All is written as KioskTransactionID >= 0, so a row with a negative ID would not
                 ' be returned.
-                db.DBSelectQuery(ClearRecords, _ds, da, "KioskTransactionID", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThanEqualTo)
+                db.DBSelectQuery(ClearRecords, _ds, da, "KioskTransactionID", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual)
 
             Case DBFindEnum.ByType
-                db.DBSelectQuery(ClearRecords, _ds, da, "Type", Value, clDatabase.SearchParameter.ParamTestEnum.EqualTo)
+                db.DBSelectQuery(ClearRecords, _ds, da, "Type", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
             Case DBFindEnum.AllUnpostedComplete
-                db.AddSelectParameter("IsPosted", 0, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
-                db.AddSelectParameter("IsComplete", 1, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("IsPosted", 0, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("IsComplete", 1, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
                 db.DBSelectQuery(ClearRecords, _ds, da)
 
             Case DBFindEnum.AllUnposted
-                db.AddSelectParameter("IsPosted", 0, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("IsPosted", 0, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
                 db.DBSelectQuery(ClearRecords, _ds, da)
 
             Case DBFindEnum.AllUnpostedByEntityID
-                db.AddSelectParameter("IsPosted", 0, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
-                db.AddSelectParameter("EntityID", Value, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("IsPosted", 0, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("EntityID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
                 db.DBSelectQuery(ClearRecords, _ds, da)
 
             Case DBFindEnum.AllExportableUnexported
@@ -94,13 +94,13 @@ Public Class KioskTransactionList
                 ' Group 1 sits under group 0 and is joined with Or. The four TransactionType tests
                 ' tagged 1 form that group, and the IsExported test tagged 0 stands beside it.
                 ' Example: an unexported CashPhoneDeposit matches, but an exported one does not.
-                db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.[Or])
-                db.AddSelectParameter("TransactionType", KioskTransaction.TransactionType.CashPhoneDeposit, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
-                db.AddSelectParameter("TransactionType", KioskTransaction.TransactionType.CreditCardPhoneDeposit, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
-                db.AddSelectParameter("TransactionType", KioskTransaction.TransactionType.CashPhoneDebitDeposit, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
-                db.AddSelectParameter("TransactionType", KioskTransaction.TransactionType.CreditPhoneDebitDeposit, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                db.AddSelectParameter("TransactionType", KioskTransaction.TransactionType.CashPhoneDeposit, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("TransactionType", KioskTransaction.TransactionType.CreditCardPhoneDeposit, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("TransactionType", KioskTransaction.TransactionType.CashPhoneDebitDeposit, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("TransactionType", KioskTransaction.TransactionType.CreditPhoneDebitDeposit, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
 
-                db.AddSelectParameter("IsExported", "0", clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("IsExported", "0", clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
 
                 db.DBSelectQuery(ClearRecords, _ds, da)
 
@@ -108,24 +108,24 @@ Public Class KioskTransactionList
 
                 ' Same Or group of the four phone deposit types as above, with no export
                 ' condition.
-                db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.[Or])
-                db.AddSelectParameter("TransactionType", KioskTransaction.TransactionType.CashPhoneDeposit, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
-                db.AddSelectParameter("TransactionType", KioskTransaction.TransactionType.CreditCardPhoneDeposit, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
-                db.AddSelectParameter("TransactionType", KioskTransaction.TransactionType.CashPhoneDebitDeposit, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
-                db.AddSelectParameter("TransactionType", KioskTransaction.TransactionType.CreditPhoneDebitDeposit, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                db.AddSelectParameter("TransactionType", KioskTransaction.TransactionType.CashPhoneDeposit, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("TransactionType", KioskTransaction.TransactionType.CreditCardPhoneDeposit, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("TransactionType", KioskTransaction.TransactionType.CashPhoneDebitDeposit, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("TransactionType", KioskTransaction.TransactionType.CreditPhoneDebitDeposit, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
 
                 db.DBSelectQuery(ClearRecords, _ds, da)
 
             Case DBFindEnum.AllExportableBratevio
 
-                db.AddSelectParameter("IsExported", "0", clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
-                db.AddSelectParameter("TransactionType", KioskTransaction.TransactionType.CashDeposit, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
-                db.AddSelectParameter("TransactionType", KioskTransaction.TransactionType.GiftCardCCPurchase, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("IsExported", "0", clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("TransactionType", KioskTransaction.TransactionType.CashDeposit, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("TransactionType", KioskTransaction.TransactionType.GiftCardCCPurchase, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
 
                 db.DBSelectQuery(ClearRecords, _ds, da)
 
             Case DBFindEnum.ByGUID
-                db.DBSelectQuery(ClearRecords, _ds, da, "GUID", Value, clDatabase.SearchParameter.ParamTestEnum.EqualTo)
+                db.DBSelectQuery(ClearRecords, _ds, da, "GUID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
             Case DBFindEnum.PendingATMTransactions
 
@@ -133,17 +133,17 @@ Public Class KioskTransactionList
                 ' (Or) accepts complete rows or group 2. Group 2 (And) accepts incomplete rows
                 ' posted in the last ten minutes. This means incomplete rows older than ten
                 ' minutes are left out.
-                db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.[Or])
-                db.AddSelectGroup(2, 1, clDatabase.SearchParameterGroup.LogicalOperationEnum.[And])
-                db.AddSelectParameter("IsComplete", 0, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 2)
+                db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                db.AddSelectGroup(2, 1, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
+                db.AddSelectParameter("IsComplete", 0, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 2)
                 ' The window is measured from DateNow when the query is built. Example: at 12:30,
                 ' incomplete rows posted after 12:20 qualify.
                 db.AddSelectParameter("DatePosted", DateNow().AddMinutes(-10), clDatabase.SearchParameter.ParamTestEnum.GreaterThan, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 2)
-                db.AddSelectParameter("IsComplete", 1, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
-                db.AddSelectParameter("IsPosted", 0, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("IsComplete", 1, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("IsPosted", 0, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
                 ' LikeBeginning matches every type whose name starts with the string returned by
                 ' GetCreditCardTransTypeString.
-                db.AddSelectParameter("TransactionType", KioskTransaction.GetCreditCardTransTypeString(), clDatabase.SearchParameter.ParamTestEnum.LikeBeginning, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("TransactionType", KioskTransaction.GetCreditCardTransTypeString(), clDatabase.SearchParameter.ParamTestEnum.LikeString, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
 
                 db.DBSelectQuery(ClearRecords, _ds, da)
 

@@ -52,14 +52,14 @@ Public Class KitProductsList
 
         Select Case Type
             Case DBFindEnum.ByKitID
-                db.DBSelectQuery(True, _ds, da, "KitProductID", Value, clDatabase.SearchParameter.ParamTestEnum.EqualTo)
+                db.DBSelectQuery(True, _ds, da, "KitProductID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
             Case DBFindEnum.ByPartProductID
-                db.AddSelectParameter("PartProductID", Value, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("PartProductID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
                 db.DBSelectQuery(True, _ds, da)
             Case DBFindEnum.All
                 ' All is written as KitProductLineID >= 0, so a row with a negative line ID would
                 ' not be returned.
-                db.DBSelectQuery(True, _ds, da, "KitProductLineID", "0", clDatabase.SearchParameter.ParamTestEnum.GreaterThanEqualTo)
+                db.DBSelectQuery(True, _ds, da, "KitProductLineID", "0", clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual)
         End Select
     End Function
 

@@ -179,20 +179,20 @@ Public Class LocationList
 
 			Select Case Type
 				Case Is = DBFindEnum.ByID
-					.DBSelectQuery(ClearRecords, _ds, CType(da, SqlClient.SqlDataAdapter), "LocationID", Value, SearchParameter.ParamTestEnum.stEquals)
+					.DBSelectQuery(ClearRecords, _ds, CType(da, SqlClient.SqlDataAdapter), "LocationID", Value, SearchParameter.ParamTestEnum.Equal)
 
 				Case Is = DBFindEnum.All
-					.AddSelectParameter("Type", 4, SearchParameter.ParamTestEnum.stLessThanOrEqual)
-					.DBSelectQuery(ClearRecords, _ds, CType(da, SqlClient.SqlDataAdapter), "LocationID", 0, SearchParameter.ParamTestEnum.stGreaterThan)
+					.AddSelectParameter("Type", 4, SearchParameter.ParamTestEnum.LessThanOrEqual)
+					.DBSelectQuery(ClearRecords, _ds, CType(da, SqlClient.SqlDataAdapter), "LocationID", 0, SearchParameter.ParamTestEnum.GreaterThan)
 
 				Case Is = DBFindEnum.ByName
-					.DBSelectQuery(ClearRecords, _ds, CType(da, SqlClient.SqlDataAdapter), "Name", Value, SearchParameter.ParamTestEnum.stEquals)
+					.DBSelectQuery(ClearRecords, _ds, CType(da, SqlClient.SqlDataAdapter), "Name", Value, SearchParameter.ParamTestEnum.Equal)
 
 				Case DBFindEnum.ByType
-					.DBSelectQuery(ClearRecords, _ds, CType(da, SqlClient.SqlDataAdapter), "Type", Value, SearchParameter.ParamTestEnum.stEquals)
+					.DBSelectQuery(ClearRecords, _ds, CType(da, SqlClient.SqlDataAdapter), "Type", Value, SearchParameter.ParamTestEnum.Equal)
 
 				Case DBFindEnum.AllProperty
-					.DBSelectQuery(ClearRecords, _ds, CType(da, SqlClient.SqlDataAdapter), "Type", 4, SearchParameter.ParamTestEnum.stGreaterThan)
+					.DBSelectQuery(ClearRecords, _ds, CType(da, SqlClient.SqlDataAdapter), "Type", 4, SearchParameter.ParamTestEnum.GreaterThan)
 
 			End Select
 

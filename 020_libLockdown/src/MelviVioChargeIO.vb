@@ -186,13 +186,13 @@ Public Class MelviVioChargeIO
         ' and ChargeCountsHash.
         ParseXMLLine()
 
-        If GlobalSettings.UserOptions.StMarysChargesResidentImportEnabled Then
+        If GlobalSettings.UserOptions.SyvaRaChargesResidentImportEnabled Then
             ' Runs before BondImport, since bonds are only created for residents found among
             ' the active resident entities.
             GenericLANDAVELImport()
         End If
 
-        If GlobalSettings.UserOptions.StMarysChargesBondImportEnabled Then
+        If GlobalSettings.UserOptions.SyvaRaChargesBondImportEnabled Then
             BondImport()
         End If
 

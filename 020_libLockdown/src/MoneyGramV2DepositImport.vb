@@ -49,19 +49,19 @@ Public Class MoneyGramV2DepositImport
     Protected Overrides Function BeforeImport() As String
         _RestrictionCheck = New RestrictionCheck
 
-        If UserOptions.PrimaryResidentRestriction("") <> 0 Then
-            _PrimaryRestrictionsList.dbfind(RestrictionList.DBFindEnum.ByID, UserOptions.PrimaryResidentRestriction(""))
+        If GlobalSettings.UserOptions.PrimaryResidentRestriction("") <> 0 Then
+            _PrimaryRestrictionsList.dbfind(RestrictionList.DBFindEnum.ByID, GlobalSettings.UserOptions.PrimaryResidentRestriction(""))
         End If
 
         If _PrimaryRestrictionsList.Count > 0 Then
             ' With a primary restriction configured, only residents matching it are loaded. Any
             ' other resident comes back as Account Not Found.
-            _Residents.DBFindByRestriction(False, FinancialEntityList.DBFindEnum.All, FinancialEntity.EntityGroupEnum.Resident, Nothing, Nothing, _PrimaryRestrictionsList, clDatabase.SearchParameterGroup.LogicalOperationEnum.restAnd)
+            _Residents.DBFindByRestriction(False, FinancialEntityList.DBFindEnum.All, FinancialEntity.EntityGroupEnum.Resident, Nothing, Nothing, _PrimaryRestrictionsList, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
         Else
             _Residents.DBFind(False, FinancialEntityList.DBFindEnum.All, FinancialEntity.EntityGroupEnum.Resident)
         End If
 
-        _MoneyGramV2Fund = SiteFunds.Find(UserOptions.MoneyGramV2FundID(""))
+        _MoneyGramV2Fund = GlobalSettings.SiteFunds.Find(GlobalSettings.UserOptions.MoneyGramV2FundID(""))
 
         If IsNothing(_MoneyGramV2Fund) Then
             Throw New Exception("MoneyGram V2 Deposit Fund not set.")
@@ -88,7 +88,7 @@ Public Class MoneyGramV2DepositImport
             If Not IsNothing(Entity) Then
 
                 ' Exit Try leaves before JoinTransaction, so a rejected line opens no transaction.
-                If Not Entity.IsActive AndAlso Not UserOptions.MoneyGramV2AllowClosedAccounts("") Then
+                If Not Entity.IsActive AndAlso Not GlobalSettings.UserOptions.MoneyGramV2AllowClosedAccounts("") Then
                     AddFailLine(Line, FailReasonsEnum.AccountClosed)
                     Exit Try
                 End If
@@ -109,7 +109,7 @@ Public Class MoneyGramV2DepositImport
                 Next
 
                 If OKToInsertTouch Then
-                    Database.JoinTransaction()
+                    GlobalSettings.Database.JoinTransaction()
 
                     Dim MainTransRef As Long
                     Dim FeeTransRef As Integer
@@ -121,11 +121,11 @@ Public Class MoneyGramV2DepositImport
                     If existingInterface.Count = 0 Then
                         Dim MainAmount As Long = import.DepositAmount
 
-                        If UserOptions.MoneyGramV2FeeFundID("") > 0 AndAlso UserOptions.MoneyGramV2FeeAmount("") > 0 Then
+                        If GlobalSettings.UserOptions.MoneyGramV2FeeFundID("") > 0 AndAlso GlobalSettings.UserOptions.MoneyGramV2FeeAmount("") > 0 Then
                             Dim MainTrans As Transaction
                             Dim transList = New TransactionList
-                            Dim FeeAmount As Integer = UserOptions.MoneyGramV2FeeAmount("")
-                            Dim FeeEntity = SiteFunds.Find(UserOptions.MoneyGramV2FeeFundID(""))
+                            Dim FeeAmount As Integer = GlobalSettings.UserOptions.MoneyGramV2FeeAmount("")
+                            Dim FeeEntity = GlobalSettings.SiteFunds.Find(GlobalSettings.UserOptions.MoneyGramV2FeeFundID(""))
 
                             ' The fee is capped at the deposit. A 500-cent fee on a 300-cent
                             ' deposit posts 0 to the resident and 300 to the fee fund.
@@ -161,13 +161,13 @@ Public Class MoneyGramV2DepositImport
                         _InterfaceTransactionDetail.DBNew(Nothing)
 
                     End If
-                    Database.CommitTransaction()
+                    GlobalSettings.Database.CommitTransaction()
                 End If
             Else
                 AddFailLine(Line, FailReasonsEnum.AccountNotFound)
             End If
         Catch ex As Exception
-            Database.RollbackTransaction()
+            GlobalSettings.Database.RollbackTransaction()
             ' No failure line is written for an exception. It is rethrown with the line number,
             ' and the original is kept as the inner exception, so the caller decides whether the
             ' import continues.
@@ -198,7 +198,7 @@ Public Class MoneyGramV2DepositImport
         Try
             If _FailedLines.Length > 0 Then
                 Dim FailureExport As New MoneyGramV2DepositImport
-                Dim ExportDir = New System.IO.DirectoryInfo(Path.Combine(UserOptions.MoneyGramDepositV2Path(""), "DepositFailures"))
+                Dim ExportDir = New System.IO.DirectoryInfo(Path.Combine(GlobalSettings.UserOptions.MoneyGramDepositV2Path(""), "DepositFailures"))
                 If Not ExportDir.Exists Then ExportDir.Create()
 
                 FailureExport.FileName = ExportDir.FullName & "\MoneyGramV2FailedDepositExport" & DateNow.ToString("MMddyyyyhhmmss") & ".csv"
@@ -220,19 +220,19 @@ Public Class MoneyGramV2DepositImport
     Public Sub ExportResidentFile()
         _RestrictionCheck = New RestrictionCheck
 
-        If UserOptions.PrimaryResidentRestriction("") <> 0 Then
-            _PrimaryRestrictionsList.dbfind(RestrictionList.DBFindEnum.ByID, UserOptions.PrimaryResidentRestriction(""))
+        If GlobalSettings.UserOptions.PrimaryResidentRestriction("") <> 0 Then
+            _PrimaryRestrictionsList.dbfind(RestrictionList.DBFindEnum.ByID, GlobalSettings.UserOptions.PrimaryResidentRestriction(""))
         End If
 
         If _PrimaryRestrictionsList.Count > 0 Then
-            _Residents.DBFindByRestriction(False, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident, Nothing, Nothing, _PrimaryRestrictionsList, clDatabase.SearchParameterGroup.LogicalOperationEnum.restAnd)
+            _Residents.DBFindByRestriction(False, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident, Nothing, Nothing, _PrimaryRestrictionsList, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
         Else
             _Residents.DBFind(False, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident)
         End If
 
         Dim lines As New System.Text.StringBuilder
         For Each resident In _Residents
-            If resident.IsActive OrElse UserOptions.MoneyGramV2AllowClosedAccounts("") Then
+            If resident.IsActive OrElse GlobalSettings.UserOptions.MoneyGramV2AllowClosedAccounts("") Then
                 lines.Append(resident.ResidentWristbandID)
                 lines.Append(",")
                 lines.Append(resident.LastName)
@@ -251,7 +251,7 @@ Public Class MoneyGramV2DepositImport
 
         If lines.Length > 0 Then
             Dim exporter As New MoneyGramV2DepositImport
-            Dim ExportDir = New System.IO.DirectoryInfo(Path.Combine(UserOptions.MoneyGramDepositV2Path(""), "ResidentExport"))
+            Dim ExportDir = New System.IO.DirectoryInfo(Path.Combine(GlobalSettings.UserOptions.MoneyGramDepositV2Path(""), "ResidentExport"))
 
             If Not ExportDir.Exists Then ExportDir.Create()
 
@@ -265,7 +265,7 @@ Public Class MoneyGramV2DepositImport
             Dim zipper As New FastZip
             Dim fi As New FileInfo(exporter.FileName)
 
-            zipper.Password = UserOptions.MoneyGramV2ZipPassword("")
+            zipper.Password = GlobalSettings.UserOptions.MoneyGramV2ZipPassword("")
             zipper.UseZip64 = UseZip64.On
 
             EventLogEntry(Me.GetType(), "Zipping to file " & Path.Combine(fi.DirectoryName, Path.GetFileNameWithoutExtension(fi.Name)) & ".zip", EventLogType.Warning)
@@ -286,7 +286,7 @@ Public Class MoneyGramV2DepositImport
         For Each fi In fis
             Try
                 ' The whole archive is read into memory before extraction.
-                ExtractZipFile(File.ReadAllBytes(fi.FullName), UserOptions.MoneyGramV2ZipPassword(""), fi.DirectoryName)
+                ExtractZipFile(File.ReadAllBytes(fi.FullName), GlobalSettings.UserOptions.MoneyGramV2ZipPassword(""), fi.DirectoryName)
                 fi.Delete()
             Catch ex As Exception
                 EventLogEntry(Me.GetType(), "Failed to unzip " & fi.FullName & ". Moving to failures folder", EventLogType.Error, ex)

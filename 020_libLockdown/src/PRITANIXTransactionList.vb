@@ -60,27 +60,27 @@ Public Class PRITANIXTransactionList
         Select Case Type
             Case DBFindEnum.AllBetweenDates
                 SQL.AddJoinParameter("PRITANIXTransactions.PrimaryEntityID", "Entities.EntityID")
-                SQL.AddSelectParameter("Entities.Name", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
-                SQL.AddSelectParameter("DatePosted", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
-                SQL.AddSelectParameter("TransactionID", 0, SearchParameter.ParamTestEnum.GreaterThanorEqualTo, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                SQL.AddSelectParameter("Entities.Name", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                SQL.AddSelectParameter("DatePosted", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                SQL.AddSelectParameter("TransactionID", 0, SearchParameter.ParamTestEnum.GreaterThanOrEqual, SearchParameter.OrderCriteriaEnum.None, False, 0)
                 If CStr(Value).Trim.Length > 0 Then
-                    SQL.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.[Or])
-                    SQL.AddSelectParameter("CreditAccount", Value, SearchParameter.ParamTestEnum.Contains, SearchParameter.OrderCriteriaEnum.None, False, 1)
-                    SQL.AddSelectParameter("DebitAccount", Value, SearchParameter.ParamTestEnum.Contains, SearchParameter.OrderCriteriaEnum.None, False, 1)
+                    SQL.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                    SQL.AddSelectParameter("CreditAccount", Value, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None, False, 1)
+                    SQL.AddSelectParameter("DebitAccount", Value, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None, False, 1)
                 End If
 
                 SQL.DBSelectQuery(True, _ds, da)
 
             Case DBFindEnum.ByTransactionID
-                SQL.DBSelectQuery(ClearRecords, _ds, da, "TransactionID", Value, SearchParameter.ParamTestEnum.EqualTo)
+                SQL.DBSelectQuery(ClearRecords, _ds, da, "TransactionID", Value, SearchParameter.ParamTestEnum.Equal)
             Case DBFindEnum.ByDebitAccount
-                SQL.DBSelectQuery(ClearRecords, _ds, da, "DebitAccount", Value, SearchParameter.ParamTestEnum.EqualTo)
+                SQL.DBSelectQuery(ClearRecords, _ds, da, "DebitAccount", Value, SearchParameter.ParamTestEnum.Equal)
             Case DBFindEnum.ByCreditAccount
-                SQL.DBSelectQuery(ClearRecords, _ds, da, "CreditAccount", Value, SearchParameter.ParamTestEnum.EqualTo)
+                SQL.DBSelectQuery(ClearRecords, _ds, da, "CreditAccount", Value, SearchParameter.ParamTestEnum.Equal)
             Case DBFindEnum.ByAccount
-                SQL.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.[Or])
-                SQL.AddSelectParameter("DebitAccount", Value, SearchParameter.ParamTestEnum.EqualTo, SearchParameter.OrderCriteriaEnum.None, False, 1)
-                SQL.AddSelectParameter("CreditAccount", Value, SearchParameter.ParamTestEnum.EqualTo, SearchParameter.OrderCriteriaEnum.None, False, 1)
+                SQL.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                SQL.AddSelectParameter("DebitAccount", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 1)
+                SQL.AddSelectParameter("CreditAccount", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 1)
                 SQL.DBSelectQuery(ClearRecords, _ds, da)
 
             Case DBFindEnum.All
@@ -88,7 +88,7 @@ Public Class PRITANIXTransactionList
                 SQL.AddSelectParameter("TransactionID", 0, SearchParameter.ParamTestEnum.GreaterThan, SearchParameter.OrderCriteriaEnum.None, False, 0)
                 SQL.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.ByPrimaryEntityID
-                SQL.AddSelectParameter("PrimaryEntityID", Value, SearchParameter.ParamTestEnum.EqualTo, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                SQL.AddSelectParameter("PrimaryEntityID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                 SQL.DBSelectQuery(ClearRecords, _ds, da)
         End Select
 
@@ -102,8 +102,8 @@ Public Class PRITANIXTransactionList
             _iCurrentRow = 0
         End If
 
-        SQL.AddSelectParameter("DatePosted", StartDate, clDatabase.SearchParameter.ParamTestEnum.GreaterThanorEqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
-        SQL.AddSelectParameter("DatePosted", EndDate, clDatabase.SearchParameter.ParamTestEnum.LessThanorEqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+        SQL.AddSelectParameter("DatePosted", StartDate, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+        SQL.AddSelectParameter("DatePosted", EndDate, clDatabase.SearchParameter.ParamTestEnum.LessThanOrEqual, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
         Me.DBFind(ClearRecords, type, value)
 
     End Function

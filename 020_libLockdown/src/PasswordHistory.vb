@@ -227,14 +227,14 @@ Public Class PasswordHistoryList
 
         Select Case Type
             Case DBFindEnum.ByUserID
-                sdb.AddSelectParameter("UserID", Value, SearchParameter.ParamTestEnum.ptEqual, SearchParameter.OrderCriteriaEnum.Unordered)
+                sdb.AddSelectParameter("UserID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
                 ' Orders by DateCreated descending, so with Top 1 the newest entry is the one
                 ' returned.
-                sdb.AddSelectParameter("DateCreated", Integer.MaxValue, SearchParameter.ParamTestEnum.ptLTE, SearchParameter.OrderCriteriaEnum.DESC)
+                sdb.AddSelectParameter("DateCreated", Integer.MaxValue, SearchParameter.ParamTestEnum.LessThanOrEqual, SearchParameter.OrderCriteriaEnum.Descending)
             Case DBFindEnum.ActiveByUserID
-                sdb.AddSelectParameter("UserID", Value, SearchParameter.ParamTestEnum.ptEqual, SearchParameter.OrderCriteriaEnum.Unordered)
-                sdb.AddSelectParameter("PasswordHistoryID", Integer.MaxValue, SearchParameter.ParamTestEnum.ptLTE, SearchParameter.OrderCriteriaEnum.DESC)
-                sdb.AddSelectParameter("DateEnded", #1/1/1900#, SearchParameter.ParamTestEnum.ptEqual, SearchParameter.OrderCriteriaEnum.Unordered)
+                sdb.AddSelectParameter("UserID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
+                sdb.AddSelectParameter("PasswordHistoryID", Integer.MaxValue, SearchParameter.ParamTestEnum.LessThanOrEqual, SearchParameter.OrderCriteriaEnum.Descending)
+                sdb.AddSelectParameter("DateEnded", #1/1/1900#, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
             Case Else
                 Throw New Exception("Unhandled Query in PasswordHistory")
         End Select

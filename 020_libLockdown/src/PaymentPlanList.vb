@@ -73,34 +73,34 @@ Public Class PaymentPlanList
 
         Select Case Type
             Case DBFindEnum.ByID
-                db.AddSelectParameter("PaymentPlanID", Value, SearchParameter.ParamTestEnum.lsEqualTo)
+                db.AddSelectParameter("PaymentPlanID", Value, SearchParameter.ParamTestEnum.Equal)
             Case DBFindEnum.All
                 ' PaymentPlanID >= 0 serves as a condition every stored plan meets, so this
                 ' returns all plans.
-                db.AddSelectParameter("PaymentPlanID", 0, SearchParameter.ParamTestEnum.lsGreaterThanOrEqual)
+                db.AddSelectParameter("PaymentPlanID", 0, SearchParameter.ParamTestEnum.GreaterThanOrEqual)
             Case DBFindEnum.AllActive
-                db.AddSelectParameter("PaymentPlanID", 0, SearchParameter.ParamTestEnum.lsGreaterThanOrEqual)
-                db.AddSelectParameter("IsActive", True, SearchParameter.ParamTestEnum.lsEqualTo, SearchParameter.OrderCriteriaEnum.lsNoOrder)
+                db.AddSelectParameter("PaymentPlanID", 0, SearchParameter.ParamTestEnum.GreaterThanOrEqual)
+                db.AddSelectParameter("IsActive", True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
             Case DBFindEnum.ByEntityID
-                db.AddSelectParameter("EntityID", Value, SearchParameter.ParamTestEnum.lsEqualTo, SearchParameter.OrderCriteriaEnum.lsNoOrder)
+                db.AddSelectParameter("EntityID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
             Case DBFindEnum.AllActiveByEntityID
-                db.AddSelectParameter("EntityID", Value, SearchParameter.ParamTestEnum.lsEqualTo, SearchParameter.OrderCriteriaEnum.lsNoOrder)
-                db.AddSelectParameter("IsActive", True, SearchParameter.ParamTestEnum.lsEqualTo, SearchParameter.OrderCriteriaEnum.lsNoOrder)
+                db.AddSelectParameter("EntityID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
+                db.AddSelectParameter("IsActive", True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
             Case DBFindEnum.AllActiveAndConfirmed
-                db.AddSelectParameter("IsActive", True, SearchParameter.ParamTestEnum.lsEqualTo, SearchParameter.OrderCriteriaEnum.lsNoOrder)
-                db.AddSelectParameter("IsConfirmed", True, SearchParameter.ParamTestEnum.lsEqualTo, SearchParameter.OrderCriteriaEnum.lsNoOrder)
+                db.AddSelectParameter("IsActive", True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
+                db.AddSelectParameter("IsConfirmed", True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
             Case DBFindEnum.ActiveAndConfirmedByPayDate
-                db.AddSelectParameter("IsActive", True, SearchParameter.ParamTestEnum.lsEqualTo, SearchParameter.OrderCriteriaEnum.lsNoOrder)
-                db.AddSelectParameter("IsConfirmed", True, SearchParameter.ParamTestEnum.lsEqualTo, SearchParameter.OrderCriteriaEnum.lsNoOrder)
+                db.AddSelectParameter("IsActive", True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
+                db.AddSelectParameter("IsConfirmed", True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
                 ' Matches plans due on or before Value, so overdue plans are included.
-                db.AddSelectParameter("NextDueDate", Value, SearchParameter.ParamTestEnum.lsLessThanOrEqualTo, SearchParameter.OrderCriteriaEnum.lsNoOrder)
+                db.AddSelectParameter("NextDueDate", Value, SearchParameter.ParamTestEnum.LessThanOrEqual, SearchParameter.OrderCriteriaEnum.None)
             Case DBFindEnum.ConfirmedByEntityIDList
-                db.AddSelectParameter("IsActive", True, SearchParameter.ParamTestEnum.lsEqualTo, SearchParameter.OrderCriteriaEnum.lsNoOrder)
-                db.AddSelectParameter("IsConfirmed", True, SearchParameter.ParamTestEnum.lsEqualTo, SearchParameter.OrderCriteriaEnum.lsNoOrder)
+                db.AddSelectParameter("IsActive", True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
+                db.AddSelectParameter("IsConfirmed", True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
                 ' Value is an ID list such as the text from BuildEntityIDList.
-                db.AddSelectParameter("EntityID", Value, SearchParameter.ParamTestEnum.lsInList, SearchParameter.OrderCriteriaEnum.lsNoOrder)
+                db.AddSelectParameter("EntityID", Value, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None)
             Case DBFindEnum.ByGUIDRef
-                db.AddSelectParameter("GUIDRef", Value, SearchParameter.ParamTestEnum.lsEqualTo, SearchParameter.OrderCriteriaEnum.lsNoOrder)
+                db.AddSelectParameter("GUIDRef", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
         End Select
 
         db.DBSelectQuery(ClearRecords, _ds, da)
@@ -120,10 +120,10 @@ Public Class PaymentPlanList
         ' handles only InactiveByEntityIDList.
         Select Case Type
             Case DBFindEnum.ActiveAndConfirmedByEntityAndPayDate
-                db.AddSelectParameter("IsActive", True, SearchParameter.ParamTestEnum.lsEqualTo, SearchParameter.OrderCriteriaEnum.lsNoOrder)
-                db.AddSelectParameter("IsConfirmed", True, SearchParameter.ParamTestEnum.lsEqualTo, SearchParameter.OrderCriteriaEnum.lsNoOrder)
-                db.AddSelectParameter("EntityID", Value1, SearchParameter.ParamTestEnum.lsEqualTo, SearchParameter.OrderCriteriaEnum.lsNoOrder)
-                db.AddSelectParameter("NextDueDate", Value2, SearchParameter.ParamTestEnum.lsLessThanOrEqualTo, SearchParameter.OrderCriteriaEnum.lsNoOrder)
+                db.AddSelectParameter("IsActive", True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
+                db.AddSelectParameter("IsConfirmed", True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
+                db.AddSelectParameter("EntityID", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
+                db.AddSelectParameter("NextDueDate", Value2, SearchParameter.ParamTestEnum.LessThanOrEqual, SearchParameter.OrderCriteriaEnum.None)
         End Select
 
         db.DBSelectQuery(ClearRecords, _ds, da)
@@ -144,19 +144,19 @@ Public Class PaymentPlanList
                 ' The join with Entities is why EntityID must be qualified with PaymentPlans here,
                 ' since both tables carry it.
                 db.AddJoinParameter("PaymentPlans.EntityID", "Entities.EntityID")
-                db.AddSelectParameter("PaymentPlans.EntityID", Value1, SearchParameter.ParamTestEnum.lsInList, SearchParameter.OrderCriteriaEnum.lsNoOrder)
+                db.AddSelectParameter("PaymentPlans.EntityID", Value1, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None)
                 ' Value2 = 0 means no start date was given. Plans are then limited to those posted
                 ' on or after the resident entity's own DateClosed.
                 If Value2 = 0 Then
-                    db.AddSelectParameter("DatePosted >= Entities.DateClosed", 0, SearchParameter.ParamTestEnum.lsInlineExpression, SearchParameter.OrderCriteriaEnum.lsNoOrder)
+                    db.AddSelectParameter("DatePosted >= Entities.DateClosed", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None)
                 Else
-                    db.AddSelectParameter("DatePosted", Value2, SearchParameter.ParamTestEnum.lsGreaterThanOrEqualTo, SearchParameter.OrderCriteriaEnum.lsNoOrder)
+                    db.AddSelectParameter("DatePosted", Value2, SearchParameter.ParamTestEnum.GreaterThanOrEqual, SearchParameter.OrderCriteriaEnum.None)
                 End If
 
                 ' Value3 is the upper bound on DatePosted and applies in both branches above.
-                db.AddSelectParameter("DatePosted", Value3, SearchParameter.ParamTestEnum.lsLessThanOrEqual, SearchParameter.OrderCriteriaEnum.lsNoOrder)
-                db.AddSelectParameter("PaymentPlans.IsActive", False, SearchParameter.ParamTestEnum.lsEqualTo, SearchParameter.OrderCriteriaEnum.lsNoOrder)
-                db.AddSelectParameter("IsConfirmed", True, SearchParameter.ParamTestEnum.lsEqualTo, SearchParameter.OrderCriteriaEnum.lsNoOrder)
+                db.AddSelectParameter("DatePosted", Value3, SearchParameter.ParamTestEnum.LessThanOrEqual, SearchParameter.OrderCriteriaEnum.None)
+                db.AddSelectParameter("PaymentPlans.IsActive", False, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
+                db.AddSelectParameter("IsConfirmed", True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
         End Select
 
         db.DBSelectQuery(ClearRecords, _ds, da)

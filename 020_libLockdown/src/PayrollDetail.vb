@@ -342,25 +342,25 @@ Public Class PayrollDetailList
 
 		Select Case Type
 			Case PayrollDetailList.DBFindEnum.ByID
-				db.DBSelectQuery(ClearRecords, _ds, da, "PayrollDetailID", Value, clDatabase.SearchParameter.ParamTestEnum.EQ)
+				db.DBSelectQuery(ClearRecords, _ds, da, "PayrollDetailID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
 			Case PayrollDetailList.DBFindEnum.All
 				' PayrollDetailID > 0 is used as a match-everything condition over saved rows.
-				db.DBSelectQuery(ClearRecords, _ds, da, "PayrollDetailID", "0", clDatabase.SearchParameter.ParamTestEnum.GT)
+				db.DBSelectQuery(ClearRecords, _ds, da, "PayrollDetailID", "0", clDatabase.SearchParameter.ParamTestEnum.GreaterThan)
 
 			Case PayrollDetailList.DBFindEnum.ByTransactionID
-				db.DBSelectQuery(ClearRecords, _ds, da, "TransactionID", Value, clDatabase.SearchParameter.ParamTestEnum.EQ)
+				db.DBSelectQuery(ClearRecords, _ds, da, "TransactionID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
 			Case PayrollDetailList.DBFindEnum.ByTransactionIDList
-				db.AddSelectParameter("TransactionID", Value, clDatabase.SearchParameter.ParamTestEnum.ListLike)
+				db.AddSelectParameter("TransactionID", Value, clDatabase.SearchParameter.ParamTestEnum.InList)
 				db.DBSelectQuery(ClearRecords, _ds, da)
 
 			Case PayrollDetailList.DBFindEnum.LatestForEntityID
 				db.AddJoinParameter("PayrollDetails.TransactionID", "Transactions.TransactionID")
-				db.AddSelectParameter("Transactions.SecEntityID", Value, clDatabase.SearchParameter.ParamTestEnum.EQ)
+				db.AddSelectParameter("Transactions.SecEntityID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
 				' Sorting on PayPeriodEndDate DESC puts the most recent pay period first for
 				' the entity.
-				db.AddSelectParameter("PayrollDetails.PayPeriodEndDate", 0, clDatabase.SearchParameter.ParamTestEnum.All, clDatabase.SearchParameter.OrderCriteriaEnum.DESC)
+				db.AddSelectParameter("PayrollDetails.PayPeriodEndDate", 0, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Descending)
 				db.DBSelectQuery(ClearRecords, _ds, da, 1)
 
 		End Select
@@ -378,8 +378,8 @@ Public Class PayrollDetailList
 		db = Globals.GlobalSettings.Database
 		da = Globals.GlobalSettings.Database.TableAdapters.PayrollDetails.DataAdapter
 
-		db.AddSelectParameter("PayPeriodStartDate", StartDate, clDatabase.SearchParameter.ParamTestEnum.GE)
-		db.AddSelectParameter("PayPeriodEndDate", EndDate, clDatabase.SearchParameter.ParamTestEnum.LE)
+		db.AddSelectParameter("PayPeriodStartDate", StartDate, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual)
+		db.AddSelectParameter("PayPeriodEndDate", EndDate, clDatabase.SearchParameter.ParamTestEnum.LessThanOrEqual)
 
 		DBFind(ClearRecords, Type, value)
 
@@ -433,7 +433,7 @@ Public Class PayrollDetailList
 					' Strips the trailing ", " left by the last ID before the list is closed.
 					s.Remove(s.Length - 2, 2)
 					s.Append(")")
-					db.AddSelectParameter(s.ToString(), 0, clDatabase.SearchParameter.ParamTestEnum.LikeList)
+					db.AddSelectParameter(s.ToString(), 0, clDatabase.SearchParameter.ParamTestEnum.Passthrough)
 					db.DBSelectQuery((i = 2000), _ds, da)
 
 					db.ResetSelectCriteria()
@@ -448,7 +448,7 @@ Public Class PayrollDetailList
 			If i Mod 2000 <> 0 Then
 				s.Remove(s.Length - 2, 2)
 				s.Append(")")
-				db.AddSelectParameter(s.ToString(), 0, clDatabase.SearchParameter.ParamTestEnum.LikeList)
+				db.AddSelectParameter(s.ToString(), 0, clDatabase.SearchParameter.ParamTestEnum.Passthrough)
 				db.DBSelectQuery((i < 2000), _ds, da)
 			End If
 		End If

@@ -63,7 +63,7 @@ Public Class PendingCashLoadList
 
             For Each dr As clDatabase.dsPendingCashLoads.PendingCashLoadsRow In dsImport.PendingCashLoads.Rows
                 ' Loads the stored row with this ID into _ds so that the Select below can find it.
-                objDB.DBSelectQuery(True, _ds, local, "PendingCashLoadID", dr.PendingCashLoadID.ToString, clDatabase.SearchParameter.ParamTestEnum._Equal)
+                objDB.DBSelectQuery(True, _ds, local, "PendingCashLoadID", dr.PendingCashLoadID.ToString, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
                 Dim DRArray() As clDatabase.dsPendingCashLoads.PendingCashLoadsRow
 
@@ -146,25 +146,25 @@ Public Class PendingCashLoadList
 
         Select Case Type
             Case DBFindEnum.ByID
-                objDB.DBSelectQuery(True, _ds, local, "PendingCashLoadID", Value, clDatabase.SearchParameter.ParamTestEnum._Equal)
+                objDB.DBSelectQuery(True, _ds, local, "PendingCashLoadID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
             Case DBFindEnum.All
                 ' "All" means every row with an ID above 0.
-                objDB.DBSelectQuery(True, _ds, local, "PendingCashLoadID", "0", clDatabase.SearchParameter.ParamTestEnum._GreaterThan)
+                objDB.DBSelectQuery(True, _ds, local, "PendingCashLoadID", "0", clDatabase.SearchParameter.ParamTestEnum.GreaterThan)
             Case DBFindEnum.ByEntityID
-                objDB.DBSelectQuery(True, _ds, local, "EntityID", Value, clDatabase.SearchParameter.ParamTestEnum._Equal)
+                objDB.DBSelectQuery(True, _ds, local, "EntityID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
             Case DBFindEnum.ByStationID
-                objDB.DBSelectQuery(True, _ds, local, "StationID", Value, clDatabase.SearchParameter.ParamTestEnum._Equal)
+                objDB.DBSelectQuery(True, _ds, local, "StationID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
             Case DBFindEnum.UnprocessedByCashDrawerID
-                objDB.AddSelectParameter("CashDrawerID", Value, clDatabase.SearchParameter.ParamTestEnum._Equal)
+                objDB.AddSelectParameter("CashDrawerID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 ' CBool(0) is False, so only unprocessed loads are returned.
-                objDB.AddSelectParameter("Processed", CBool(0), clDatabase.SearchParameter.ParamTestEnum._Equal)
+                objDB.AddSelectParameter("Processed", CBool(0), clDatabase.SearchParameter.ParamTestEnum.Equal)
                 objDB.DBSelectQuery(True, _ds, local)
             Case DBFindEnum.UnprocessedByItemGuid
-                objDB.AddSelectParameter("ItemGuid", Value, clDatabase.SearchParameter.ParamTestEnum._Equal)
-                objDB.AddSelectParameter("Processed", CBool(0), clDatabase.SearchParameter.ParamTestEnum._Equal)
+                objDB.AddSelectParameter("ItemGuid", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                objDB.AddSelectParameter("Processed", CBool(0), clDatabase.SearchParameter.ParamTestEnum.Equal)
                 objDB.DBSelectQuery(True, _ds, local)
             Case DBFindEnum.Unprocessed
-                objDB.AddSelectParameter("Processed", CBool(0), clDatabase.SearchParameter.ParamTestEnum._Equal)
+                objDB.AddSelectParameter("Processed", CBool(0), clDatabase.SearchParameter.ParamTestEnum.Equal)
                 objDB.DBSelectQuery(True, _ds, local)
         End Select
 
@@ -183,14 +183,14 @@ Public Class PendingCashLoadList
 
         Select Case Type
             Case DBFindEnum.UnprocessedByEntityIDAndStationID
-                objDB.AddSelectParameter("EntityID", Value1, clDatabase.SearchParameter.ParamTestEnum._Equal)
-                objDB.AddSelectParameter("StationID", Value2, clDatabase.SearchParameter.ParamTestEnum._Equal)
-                objDB.AddSelectParameter("Processed", CBool(0), clDatabase.SearchParameter.ParamTestEnum._Equal)
+                objDB.AddSelectParameter("EntityID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                objDB.AddSelectParameter("StationID", Value2, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                objDB.AddSelectParameter("Processed", CBool(0), clDatabase.SearchParameter.ParamTestEnum.Equal)
                 objDB.DBSelectQuery(True, _ds, local)
             Case DBFindEnum.UnprocessedByStationIDAndGuid
-                objDB.AddSelectParameter("StationID", Value1, clDatabase.SearchParameter.ParamTestEnum._Equal)
-                objDB.AddSelectParameter("ItemGuid", Value2, clDatabase.SearchParameter.ParamTestEnum._Equal)
-                objDB.AddSelectParameter("Processed", CBool(0), clDatabase.SearchParameter.ParamTestEnum._Equal)
+                objDB.AddSelectParameter("StationID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                objDB.AddSelectParameter("ItemGuid", Value2, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                objDB.AddSelectParameter("Processed", CBool(0), clDatabase.SearchParameter.ParamTestEnum.Equal)
                 objDB.DBSelectQuery(True, _ds, local)
 
             Case Else
@@ -490,7 +490,7 @@ Public Class PendingCashLoadList
     End Function
 
 #Region "COLLECTION INFRASTRUCTURE"
-    Default Protected Overloads Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
+    Protected Overloads Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
         Get
             Return Me.Item(index)
         End Get

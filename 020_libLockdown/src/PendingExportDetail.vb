@@ -185,7 +185,7 @@ Public Class PendingExportDetailList
         Select Case Type
             Case DBFindEnum.ByPendingExportID
                 ' Selects all attempts for one pending export, unordered.
-                sdb.AddSelectParameter("PendingExportID", Value, SearchParameter.ParamTestEnum.ptEqual, SearchParameter.OrderCriteriaEnum.Unordered)
+                sdb.AddSelectParameter("PendingExportID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
 
             Case Else
                 Throw New Exception("Unhandled Single Parameter RestrictionOverride Query")
@@ -235,7 +235,7 @@ Public Class PendingExportDetailList
         End If
     End Function
 
-    Default Protected Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
+    Protected Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
         Get
             Return Item(index)
         End Get

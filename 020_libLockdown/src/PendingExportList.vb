@@ -51,11 +51,11 @@ Public Class PendingExportList
         Select Case Type
             Case DBFindEnum.NotExported
                 ' IsExported = 0 selects exports not yet done. Value is not used in this case.
-                sdb.AddSelectParameter("IsExported", 0, SearchParameter.ParamTestEnum.ptEqual, SearchParameter.OrderCriteriaEnum.Unordered)
+                sdb.AddSelectParameter("IsExported", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
             Case DBFindEnum.ByTypeNotExported
                 ' Narrows the search to one export type while still requiring not exported.
-                sdb.AddSelectParameter("ExportType", Value, SearchParameter.ParamTestEnum.ptEqual, SearchParameter.OrderCriteriaEnum.Unordered)
-                sdb.AddSelectParameter("IsExported", 0, SearchParameter.ParamTestEnum.ptEqual, SearchParameter.OrderCriteriaEnum.Unordered)
+                sdb.AddSelectParameter("ExportType", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
+                sdb.AddSelectParameter("IsExported", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
             Case Else
                 Throw New Exception("Unhandled Single Parameter RestrictionOverride Query")
         End Select
@@ -76,8 +76,8 @@ Public Class PendingExportList
 
         Select Case Type
             Case DBFindEnum.ByTypeNotExported
-                sdb.AddSelectParameter("ExportType", Value1, SearchParameter.ParamTestEnum.ptEqual, SearchParameter.OrderCriteriaEnum.Unordered)
-                sdb.AddSelectParameter("IsExported", 0, SearchParameter.ParamTestEnum.ptEqual, SearchParameter.OrderCriteriaEnum.Unordered)
+                sdb.AddSelectParameter("ExportType", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
+                sdb.AddSelectParameter("IsExported", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
             Case Else
                 Throw New Exception("Unhandled multi parameter RestrictionOverride Query")
         End Select
@@ -114,7 +114,7 @@ Public Class PendingExportList
         End If
     End Function
 
-    Default Protected Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
+    Protected Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
         Get
             Return Item(index)
         End Get

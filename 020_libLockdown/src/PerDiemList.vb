@@ -56,17 +56,17 @@ Public Class PerDiemList : Inherits TableCollectionBase(Of PerDiem)
             Case (DBFindEnum.ByID)
                 db.DBSelectQuery(True, _ds, da, "PerDiemID", Value)
             Case (DBFindEnum.All)
-                db.DBSelectQuery(True, _ds, da, "PerDiemID", "0", clDatabase.SearchParameter.ParamTestEnum.NOT_EQUAL_TO)
+                db.DBSelectQuery(True, _ds, da, "PerDiemID", "0", clDatabase.SearchParameter.ParamTestEnum.NotEqual)
             Case (DBFindEnum.ByEntityID)
                 db.AddSelectParameter("EntityID", Value)
                 ' Sorts by DateStart with the newest first.
-                db.AddSelectParameter("DateStart", 0, Nothing, clDatabase.SearchParameter.OrderCriteriaEnum.ORDER_DESCENDING)
+                db.AddSelectParameter("DateStart", 0, Nothing, clDatabase.SearchParameter.OrderCriteriaEnum.Descending)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case (DBFindEnum.OpenByEntityID)
                 db.AddSelectParameter("EntityID", Value)
                 ' Only rows whose IsClosed is 0 are returned.
                 db.AddSelectParameter("IsClosed", 0)
-                db.AddSelectParameter("DateStart", 0, Nothing, clDatabase.SearchParameter.OrderCriteriaEnum.ORDER_DESCENDING)
+                db.AddSelectParameter("DateStart", 0, Nothing, clDatabase.SearchParameter.OrderCriteriaEnum.Descending)
                 db.DBSelectQuery(ClearRecords, _ds, da)
         End Select
 
@@ -90,7 +90,7 @@ Public Class PerDiemList : Inherits TableCollectionBase(Of PerDiem)
                 Dim startDate As Date = CDate(Value3)
                 db.AddSelectParameter("EntityID", Value1)
                 db.AddSelectParameter("PerDiemEntityID", Value2)
-                db.AddSelectParameter("DateStart", Value2, Nothing, clDatabase.SearchParameter.OrderCriteriaEnum.ORDER_DESCENDING)
+                db.AddSelectParameter("DateStart", Value2, Nothing, clDatabase.SearchParameter.OrderCriteriaEnum.Descending)
             ' Value1 is the PerDiemEntityID, Value2 the range start and Value3 the range end.
             ' Value4 is not read.
             Case DBFindEnum.TRI_ByPerDiemEntityIDStartDateEndDate
@@ -99,43 +99,43 @@ Public Class PerDiemList : Inherits TableCollectionBase(Of PerDiem)
                 Dim startDate As Date = CDate(Value2)
                 Dim endDate As Date = CDate(Value3)
                 db.AddSelectParameter("PerDiemEntityID", PerDiemEntityID)
-                db.AddSelectParameter("DateStart", startDate, Nothing, clDatabase.SearchParameter.OrderCriteriaEnum.ORDER_DESCENDING)
+                db.AddSelectParameter("DateStart", startDate, Nothing, clDatabase.SearchParameter.OrderCriteriaEnum.Descending)
 
                 ' Groups 2 to 5 sit under group 1 and are joined by OR. A record matches when any
                 ' one of them holds.
-                db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OPERATION_AND)
+                db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
 
                 ' Open records match when they start on or before the range end.
-                db.AddSelectGroup(2, 1, clDatabase.SearchParameterGroup.LogicalOperationEnum.OPERATION_OR)
+                db.AddSelectGroup(2, 1, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
                 db.AddSelectParameter("IsClosed", "0", , , , 2)
-                db.AddSelectParameter("DateStart", endDate, clDatabase.SearchParameter.ParamTestEnum.LESS_THAN_OR_EQUAL_TO, , , 2)
+                db.AddSelectParameter("DateStart", endDate, clDatabase.SearchParameter.ParamTestEnum.LessThanOrEqual, , , 2)
 
                 ' Closed records match when they cover the whole range.
-                db.AddSelectGroup(3, 1, clDatabase.SearchParameterGroup.LogicalOperationEnum.OPERATION_OR)
+                db.AddSelectGroup(3, 1, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
                 db.AddSelectParameter("IsClosed", "1", , , , 3)
-                db.AddSelectParameter("DateStart", startDate, clDatabase.SearchParameter.ParamTestEnum.LESS_THAN_OR_EQUAL_TO, , , 3)
-                db.AddSelectParameter("DateEnd", endDate, clDatabase.SearchParameter.ParamTestEnum.GREATER_THAN, , , 3)
+                db.AddSelectParameter("DateStart", startDate, clDatabase.SearchParameter.ParamTestEnum.LessThanOrEqual, , , 3)
+                db.AddSelectParameter("DateEnd", endDate, clDatabase.SearchParameter.ParamTestEnum.GreaterThan, , , 3)
 
                 ' Closed records match when they start inside the range, after its start and on or
                 ' before its end.
-                db.AddSelectGroup(4, 1, clDatabase.SearchParameterGroup.LogicalOperationEnum.OPERATION_OR)
+                db.AddSelectGroup(4, 1, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
                 db.AddSelectParameter("IsClosed", "1", , , , 4)
-                db.AddSelectParameter("DateStart", startDate, clDatabase.SearchParameter.ParamTestEnum.GREATER_THAN, , , 4)
-                db.AddSelectParameter("DateStart", endDate, clDatabase.SearchParameter.ParamTestEnum.LESS_THAN_OR_EQUAL_TO, , , 4)
+                db.AddSelectParameter("DateStart", startDate, clDatabase.SearchParameter.ParamTestEnum.GreaterThan, , , 4)
+                db.AddSelectParameter("DateStart", endDate, clDatabase.SearchParameter.ParamTestEnum.LessThanOrEqual, , , 4)
 
                 ' Closed records match when they end inside the range. For a range of 1 to 31
                 ' March, a closed record from 15 February to 10 March matches here.
-                db.AddSelectGroup(5, 1, clDatabase.SearchParameterGroup.LogicalOperationEnum.OPERATION_OR)
+                db.AddSelectGroup(5, 1, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
                 db.AddSelectParameter("IsClosed", "1", , , , 5)
-                db.AddSelectParameter("DateEnd", startDate, clDatabase.SearchParameter.ParamTestEnum.GREATER_THAN, , , 5)
-                db.AddSelectParameter("DateEnd", endDate, clDatabase.SearchParameter.ParamTestEnum.LESS_THAN_OR_EQUAL_TO, , , 5)
+                db.AddSelectParameter("DateEnd", startDate, clDatabase.SearchParameter.ParamTestEnum.GreaterThan, , , 5)
+                db.AddSelectParameter("DateEnd", endDate, clDatabase.SearchParameter.ParamTestEnum.LessThanOrEqual, , , 5)
 
                 db.DBSelectQuery(ClearRecords, _ds, da)
         End Select
 
     End Function
 
-    Default Protected Overloads Overrides ReadOnly Property ChildItem(index As Integer) As Object
+    Protected Overloads Overrides ReadOnly Property ChildItem(index As Integer) As Object
         Get
             Return (Item(index))
         End Get

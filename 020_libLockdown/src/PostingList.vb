@@ -66,43 +66,43 @@ Public Class PostingList
 
         Select Case Type
             Case DBFindEnum.ByID
-                QueryObj.DBSelectQuery(ClearRecords, _ds, cmd, "PostingID", Value, SearchParameter.ParamTestEnum.ptEqualTo)
+                QueryObj.DBSelectQuery(ClearRecords, _ds, cmd, "PostingID", Value, SearchParameter.ParamTestEnum.Equal)
             Case DBFindEnum.All
-                QueryObj.DBSelectQuery(ClearRecords, _ds, cmd, "PostingID", 0, SearchParameter.ParamTestEnum.ptGreaterThan)
+                QueryObj.DBSelectQuery(ClearRecords, _ds, cmd, "PostingID", 0, SearchParameter.ParamTestEnum.GreaterThan)
             Case DBFindEnum.MostRecentByFacilityID
                 ' Parameters build up on the shared Database object and are used by the next
                 ' DBSelectQuery call. Adding them without running a query would carry them into
                 ' the next search.
-                QueryObj.AddSelectParameter("FacilityID", Value, SearchParameter.ParamTestEnum.ptEqualTo, SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
+                QueryObj.AddSelectParameter("FacilityID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                 ' Sorted by PostingID descending so the newest posting comes first.
-                QueryObj.AddSelectParameter("PostingID", 0, SearchParameter.ParamTestEnum.ptNone, SearchParameter.OrderCriteriaEnum.ocDescending, False, 0)
+                QueryObj.AddSelectParameter("PostingID", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Descending, False, 0)
                 QueryObj.DBSelectQuery(ClearRecords, _ds, cmd, 1)
             Case DBFindEnum.MostRecentCollectByFacilityID
-                QueryObj.AddSelectParameter("FacilityID", Value, SearchParameter.ParamTestEnum.ptEqualTo, SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
-                QueryObj.AddSelectParameter("PostingID", 0, SearchParameter.ParamTestEnum.ptNone, SearchParameter.OrderCriteriaEnum.ocDescending, False, 0)
+                QueryObj.AddSelectParameter("FacilityID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                QueryObj.AddSelectParameter("PostingID", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Descending, False, 0)
                 ' Cast to Byte so the value matches the column type.
-                QueryObj.AddSelectParameter("Type", CType(0, Byte), SearchParameter.ParamTestEnum.ptEqualTo, SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
+                QueryObj.AddSelectParameter("Type", CType(0, Byte), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                 QueryObj.DBSelectQuery(ClearRecords, _ds, cmd, 1)
             Case DBFindEnum.AllIncompleteByFacilityID
-                QueryObj.AddSelectParameter("FacilityID", Value, SearchParameter.ParamTestEnum.ptEqualTo, SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
+                QueryObj.AddSelectParameter("FacilityID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                 ' Status 255 marks a completed posting. Every other status counts as incomplete.
-                QueryObj.DBSelectQuery(ClearRecords, _ds, cmd, "Status", CType(255, Byte), SearchParameter.ParamTestEnum.ptNotEqualTo)
+                QueryObj.DBSelectQuery(ClearRecords, _ds, cmd, "Status", CType(255, Byte), SearchParameter.ParamTestEnum.NotEqual)
             Case DBFindEnum.ByGuid
-                QueryObj.AddSelectParameter("GuidRef", Value, SearchParameter.ParamTestEnum.ptEqualTo, SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
+                QueryObj.AddSelectParameter("GuidRef", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                 QueryObj.DBSelectQuery(ClearRecords, _ds, cmd)
             Case DBFindEnum.MostRecentByFacilityIdAndType
-                QueryObj.AddSelectParameter("FacilityID", Value, SearchParameter.ParamTestEnum.ptEqualTo, SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
-                QueryObj.AddSelectParameter("PostingID", 0, SearchParameter.ParamTestEnum.ptNone, SearchParameter.OrderCriteriaEnum.ocDescending, False, 0)
-                QueryObj.AddSelectParameter("Type", Value2, SearchParameter.ParamTestEnum.ptEqualTo, SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
+                QueryObj.AddSelectParameter("FacilityID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                QueryObj.AddSelectParameter("PostingID", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Descending, False, 0)
+                QueryObj.AddSelectParameter("Type", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                 QueryObj.DBSelectQuery(ClearRecords, _ds, cmd, 1)
             Case DBFindEnum.ByGUIDAndType
-                QueryObj.AddSelectParameter("GuidRef", Value, SearchParameter.ParamTestEnum.ptEqualTo, SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
-                QueryObj.AddSelectParameter("Type", Value2, SearchParameter.ParamTestEnum.ptEqualTo, SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
+                QueryObj.AddSelectParameter("GuidRef", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                QueryObj.AddSelectParameter("Type", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                 QueryObj.DBSelectQuery(ClearRecords, _ds, cmd)
             Case DBFindEnum.AllIncompleteByFacilityIDAndType
-                QueryObj.AddSelectParameter("FacilityID", Value, SearchParameter.ParamTestEnum.ptEqualTo, SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
-                QueryObj.AddSelectParameter("Type", Value2, SearchParameter.ParamTestEnum.ptEqualTo, SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
-                QueryObj.DBSelectQuery(ClearRecords, _ds, cmd, "Status", CType(255, Byte), SearchParameter.ParamTestEnum.ptNotEqualTo)
+                QueryObj.AddSelectParameter("FacilityID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                QueryObj.AddSelectParameter("Type", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                QueryObj.DBSelectQuery(ClearRecords, _ds, cmd, "Status", CType(255, Byte), SearchParameter.ParamTestEnum.NotEqual)
         End Select
 
     End Function
@@ -121,14 +121,14 @@ Public Class PostingList
         End If
         Select Case Type
             Case DBFindEnum.CollectStartedBetween
-                QueryObj.AddSelectParameter("Postings.Type", Posting.Types.Collect, SearchParameter.ParamTestEnum.ptEqualTo, SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
-                QueryObj.AddSelectParameter("Postings.DateStarted", StartDate.ToString, SearchParameter.ParamTestEnum.ptGreaterThanOrEquals, SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
-                QueryObj.AddSelectParameter("Postings.DateStarted", EndDate.ToString, SearchParameter.ParamTestEnum.ptLessThanOrEquals, SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
+                QueryObj.AddSelectParameter("Postings.Type", Posting.Types.Collect, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                QueryObj.AddSelectParameter("Postings.DateStarted", StartDate.ToString, SearchParameter.ParamTestEnum.GreaterThanOrEqual, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                QueryObj.AddSelectParameter("Postings.DateStarted", EndDate.ToString, SearchParameter.ParamTestEnum.LessThanOrEqual, SearchParameter.OrderCriteriaEnum.None, False, 0)
             Case DBFindEnum.CollectByGUIDListStartedBetween
-                QueryObj.AddSelectParameter("Postings.GuidRef", Value, SearchParameter.ParamTestEnum.ptIn, SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
-                QueryObj.AddSelectParameter("Postings.Type", Posting.Types.Collect, SearchParameter.ParamTestEnum.ptEqualTo, SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
-                QueryObj.AddSelectParameter("Postings.DateStarted", StartDate.ToString, SearchParameter.ParamTestEnum.ptGreaterThanOrEquals, SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
-                QueryObj.AddSelectParameter("Postings.DateStarted", EndDate.ToString, SearchParameter.ParamTestEnum.ptLessThanOrEquals, SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
+                QueryObj.AddSelectParameter("Postings.GuidRef", Value, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                QueryObj.AddSelectParameter("Postings.Type", Posting.Types.Collect, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                QueryObj.AddSelectParameter("Postings.DateStarted", StartDate.ToString, SearchParameter.ParamTestEnum.GreaterThanOrEqual, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                QueryObj.AddSelectParameter("Postings.DateStarted", EndDate.ToString, SearchParameter.ParamTestEnum.LessThanOrEqual, SearchParameter.OrderCriteriaEnum.None, False, 0)
         End Select
         QueryObj.DBSelectQuery(ClearRecords, _ds, cmd)
     End Function

@@ -65,7 +65,7 @@ Public Class PreBookingList
                 db.AddSelectParameter("Status", PreBooking.Statuses.Voided, clDatabase.SearchParameter.ParamTestEnum.NotEqual, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
                 ' The cutoff uses local time. A call at 10:00 matches rows created at or before
                 ' 10:00 two days earlier.
-                db.AddSelectParameter("DateCreated", Date.Now.AddDays(-2), clDatabase.SearchParameter.ParamTestEnum.LessOrEqualThan, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("DateCreated", Date.Now.AddDays(-2), clDatabase.SearchParameter.ParamTestEnum.LessThanOrEqual, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
 
                 db.DBSelectQuery(ClearRecords, _ds, CType(adapter, System.Data.SqlClient.SqlDataAdapter))
             Case DBFindEnum.ByTransactionID

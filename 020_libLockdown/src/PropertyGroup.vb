@@ -230,11 +230,11 @@ Public Class PropertyGroupList
             Case DBFindEnum.All
                 ' PropertyGroupID >= 0 matches every saved group; GroupName with test None and
                 ' ascending order sorts rather than filters.
-                sdo.AddSelectParameter("PropertyGroupID", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThanEqual)
-                sdo.AddSelectParameter("GroupName", 0, clDatabase.SearchParameter.ParamTestEnum.None, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
+                sdo.AddSelectParameter("PropertyGroupID", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual)
+                sdo.AddSelectParameter("GroupName", 0, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
             Case DBFindEnum.AllActive
-                sdo.AddSelectParameter("PropertyGroupID", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThanEqual)
-                sdo.AddSelectParameter("GroupName", 0, clDatabase.SearchParameter.ParamTestEnum.None, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
+                sdo.AddSelectParameter("PropertyGroupID", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual)
+                sdo.AddSelectParameter("GroupName", 0, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
                 sdo.AddSelectParameter("IsActive", 1, clDatabase.SearchParameter.ParamTestEnum.Equal)
             Case DBFindEnum.ByGroupName
                 ' Value is used only by ByGroupName, ByID and ByIDList; the other searches ignore
@@ -245,13 +245,13 @@ Public Class PropertyGroupList
             Case DBFindEnum.ByIDList
                 sdo.AddSelectParameter("PropertyGroupID", Value, clDatabase.SearchParameter.ParamTestEnum.InList, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
             Case DBFindEnum.AllActiveFacilityProvided
-                sdo.AddSelectParameter("PropertyGroupID", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThanEqual)
-                sdo.AddSelectParameter("GroupName", 0, clDatabase.SearchParameter.ParamTestEnum.None, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
+                sdo.AddSelectParameter("PropertyGroupID", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual)
+                sdo.AddSelectParameter("GroupName", 0, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
                 sdo.AddSelectParameter("IsActive", 1, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 sdo.AddSelectParameter("IsFacilityProvided", 1, clDatabase.SearchParameter.ParamTestEnum.Equal)
             Case DBFindEnum.AllActiveFacilityProvidedWithReplacement
-                sdo.AddSelectParameter("PropertyGroupID", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThanEqual)
-                sdo.AddSelectParameter("GroupName", 0, clDatabase.SearchParameter.ParamTestEnum.None, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
+                sdo.AddSelectParameter("PropertyGroupID", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual)
+                sdo.AddSelectParameter("GroupName", 0, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
                 sdo.AddSelectParameter("IsActive", 1, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 sdo.AddSelectParameter("IsFacilityProvided", 1, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 sdo.AddSelectParameter("ReplacementDays", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThan)

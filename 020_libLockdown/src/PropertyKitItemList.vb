@@ -133,7 +133,7 @@ Public Class PropertyKitItemList
             Case DBFindEnum.All
 
                 ' PropertyKitItemID > 0 matches every saved item, active or not.
-                db.AddSelectParameter("PropertyKitItemID", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThanTest, clDatabase.SearchParameter.OrderCriteriaEnum.Descending, False, 0)
+                db.AddSelectParameter("PropertyKitItemID", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThan, clDatabase.SearchParameter.OrderCriteriaEnum.Descending, False, 0)
                 ' This entry uses NoTest with a zero value, so it is there for its sort order.
                 db.AddSelectParameter("ItemDescription", 0, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Descending, False, 0)
 
@@ -141,24 +141,24 @@ Public Class PropertyKitItemList
 
                 ' Only active items of the kit are returned. ByPropertyKitItemID has no IsActive
                 ' test and can return an inactive item.
-                db.AddSelectParameter("PropertyKitID", Value1, clDatabase.SearchParameter.ParamTestEnum.EqualsTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
-                db.AddSelectParameter("IsActive", True, clDatabase.SearchParameter.ParamTestEnum.EqualsTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("PropertyKitID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("IsActive", True, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
                 db.AddSelectParameter("ItemDescription", 0, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Descending, False, 0)
 
             Case DBFindEnum.AllActive
 
-                db.AddSelectParameter("PropertyKitItemID", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThanTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
-                db.AddSelectParameter("IsActive", True, clDatabase.SearchParameter.ParamTestEnum.EqualsTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("PropertyKitItemID", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThan, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("IsActive", True, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
                 db.AddSelectParameter("ItemDescription", 0, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Descending, False, 0)
 
             Case DBFindEnum.ByPropertyGroupIDActive
 
-                db.AddSelectParameter("GroupID", Value1, clDatabase.SearchParameter.ParamTestEnum.EqualsTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
-                db.AddSelectParameter("IsActive", True, clDatabase.SearchParameter.ParamTestEnum.EqualsTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("GroupID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("IsActive", True, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
 
             Case DBFindEnum.ByPropertyKitItemID
 
-                db.AddSelectParameter("PropertyKitItemID", Value1, clDatabase.SearchParameter.ParamTestEnum.EqualsTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("PropertyKitItemID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
 
             Case Else
 
@@ -213,7 +213,7 @@ Public Class PropertyKitItemList
                     sList.Remove(sList.Length - 2, 2)
                     sList.Append(")")
                     db.AddSelectParameter(sList.ToString, 0, clDatabase.SearchParameter.ParamTestEnum.InList, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
-                    db.AddSelectParameter("IsActive", True, clDatabase.SearchParameter.ParamTestEnum.EqualsTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                    db.AddSelectParameter("IsActive", True, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
                     db.DBSelectQuery(iCount = 2000, _ds, da)
                     ' Clears this batch's IN list and IsActive test so they are not combined with
                     ' the next batch.
@@ -230,7 +230,7 @@ Public Class PropertyKitItemList
                 sList.Remove(sList.Length - 2, 2)
                 sList.Append(")")
                 db.AddSelectParameter(sList.ToString, 0, clDatabase.SearchParameter.ParamTestEnum.InList, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
-                db.AddSelectParameter("IsActive", True, clDatabase.SearchParameter.ParamTestEnum.EqualsTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("IsActive", True, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
                 ' iCount < 2000 is True only when this is the sole batch.
                 db.DBSelectQuery(iCount < 2000, _ds, da)
             End If

@@ -106,50 +106,50 @@ Public Class PropertyKitList
         If ClearRecords = True Then Clear()
         ' Every search type is limited to the current facility when its ID is above zero. With 0
         ' or less, kits of all facilities match.
-        If globals.GlobalSettings.CurrentFacility.FacilityID > 0 Then db.AddSelectParameter("FacilityID", globals.GlobalSettings.CurrentFacility.FacilityID, clDatabase.SearchParameter.ParamTestEnum.EqualsTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+        If globals.GlobalSettings.CurrentFacility.FacilityID > 0 Then db.AddSelectParameter("FacilityID", globals.GlobalSettings.CurrentFacility.FacilityID, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
 
         Select Case Type
             Case DBFindEnum.ByID
-                db.AddSelectParameter("PropertyKitID", Value1, clDatabase.SearchParameter.ParamTestEnum.EqualsTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("PropertyKitID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
 
             Case DBFindEnum.All
-                db.AddSelectParameter("PropertyKitID", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThanTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("PropertyKitID", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThan, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
                 db.AddSelectParameter("KitName", 0, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Descending, False, 0)
 
             Case DBFindEnum.AllActive
-                db.AddSelectParameter("PropertyKitID", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThanTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("PropertyKitID", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThan, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
                 ' IsActive is passed as 1 here but as True under ByIDList.
-                db.AddSelectParameter("IsActive", 1, clDatabase.SearchParameter.ParamTestEnum.EqualsTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("IsActive", 1, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
                 db.AddSelectParameter("KitName", 0, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Descending, False, 0)
 
             ' Value1 is the kit name and Value2 the IsGlobal flag. Only active kits match.
             Case DBFindEnum.ByKitNameAndIsGlobal
-                db.AddSelectParameter("KitName", Value1, clDatabase.SearchParameter.ParamTestEnum.EqualsTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
-                db.AddSelectParameter("IsGlobal", Value2, clDatabase.SearchParameter.ParamTestEnum.EqualsTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
-                db.AddSelectParameter("IsActive", 1, clDatabase.SearchParameter.ParamTestEnum.EqualsTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("KitName", Value1, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("IsGlobal", Value2, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("IsActive", 1, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
 
             Case DBFindEnum.AvailableToUser
-                db.AddSelectParameter("IsActive", 1, clDatabase.SearchParameter.ParamTestEnum.EqualsTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("IsActive", 1, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
 
                 ' Group 1 joins its members with OR. Parameters whose last argument is 1 go into
                 ' it, so a kit qualifies either by belonging to user Value1 or by being global.
                 db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
-                db.AddSelectParameter("UserID", Value1, clDatabase.SearchParameter.ParamTestEnum.EqualsTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 1)
-                db.AddSelectParameter("IsGlobal", 1, clDatabase.SearchParameter.ParamTestEnum.EqualsTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 1)
+                db.AddSelectParameter("UserID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 1)
+                db.AddSelectParameter("IsGlobal", 1, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 1)
 
                 db.AddSelectParameter("KitName", 0, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Descending, False, 0)
 
             Case DBFindEnum.ByIDList
                 ' Value1 carries the whole ID list as one value, tested with InIDList.
-                db.AddSelectParameter("PropertyKitID", Value1, clDatabase.SearchParameter.ParamTestEnum.InIDList, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
-                db.AddSelectParameter("IsActive", True, clDatabase.SearchParameter.ParamTestEnum.EqualsTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("PropertyKitID", Value1, clDatabase.SearchParameter.ParamTestEnum.InList, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                db.AddSelectParameter("IsActive", True, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
 
             Case DBFindEnum.AvailableToUserAll
                 ' Uses the same user-or-global group as AvailableToUser, but has no IsActive test,
                 ' so inactive kits are returned too.
                 db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
-                db.AddSelectParameter("UserID", Value1, clDatabase.SearchParameter.ParamTestEnum.EqualsTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 1)
-                db.AddSelectParameter("IsGlobal", 1, clDatabase.SearchParameter.ParamTestEnum.EqualsTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 1)
+                db.AddSelectParameter("UserID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 1)
+                db.AddSelectParameter("IsGlobal", 1, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending, False, 1)
                 db.AddSelectParameter("KitName", 0, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Descending, False, 0)
 
             Case Else

@@ -242,7 +242,7 @@ Public Class RALSAVIADebitTime
     ''' Returns 0 after logging when the call fails or the response is unsuccessful. A caller
     ''' cannot tell that apart from a real zero balance.
     ''' </summary>
-    Public Function DebitInquiry(Entity As FinancialEntity, PhoneOrderID As Boolean, Username As String, Password As String) As Integer
+    Public Overloads Function DebitInquiry(Entity As FinancialEntity, PhoneOrderID As Boolean, Username As String, Password As String) As Integer
         Dim Balance As Integer = 0
         Try
             Dim ResponseObject As ResponseObject

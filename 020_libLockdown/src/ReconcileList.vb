@@ -39,29 +39,29 @@ Public Class ReconcileList
                 db.DBSelectQuery(True, _ds, da, "ReconcileID", Value)
 
             Case DBFindEnum.All
-                db.AddSelectParameter("BankAccountID", GlobalSettings.BankAccounts.MakeBankAccountListString, clDatabase.SearchParameter.ParamTestEnum.IsInList)
+                db.AddSelectParameter("BankAccountID", GlobalSettings.BankAccounts.MakeBankAccountListString, clDatabase.SearchParameter.ParamTestEnum.InList)
                 ' ReconcileID > 0 matches every stored row, limited to the bank accounts in the
                 ' list string.
-                db.DBSelectQuery(True, _ds, da, "ReconcileID", "0", clDatabase.SearchParameter.ParamTestEnum.IsGreaterThan)
+                db.DBSelectQuery(True, _ds, da, "ReconcileID", "0", clDatabase.SearchParameter.ParamTestEnum.GreaterThan)
             Case DBFindEnum.AllByBankAccountID
                 db.AddSelectParameter("BankAccountID", BankAccountID)
-                db.DBSelectQuery(True, _ds, da, "ReconcileID", "0", clDatabase.SearchParameter.ParamTestEnum.IsGreaterThan)
+                db.DBSelectQuery(True, _ds, da, "ReconcileID", "0", clDatabase.SearchParameter.ParamTestEnum.GreaterThan)
 
             Case DBFindEnum.PriorTo
                 db.AddSelectParameter("BankAccountID", BankAccountID)
                 ' Descending order puts the latest statement before the given date first.
-                db.AddSelectParameter("StatementDate", Value, clDatabase.SearchParameter.ParamTestEnum.IsLessThan, clDatabase.SearchParameter.OrderCriteriaEnum.Descending)
+                db.AddSelectParameter("StatementDate", Value, clDatabase.SearchParameter.ParamTestEnum.LessThan, clDatabase.SearchParameter.OrderCriteriaEnum.Descending)
                 db.DBSelectQuery(False, _ds, da)
 
             Case DBFindEnum.ByStatementDate
                 db.AddSelectParameter("BankAccountID", BankAccountID)
-                db.AddSelectParameter("StatementDate", Value, clDatabase.SearchParameter.ParamTestEnum.IsEqual, clDatabase.SearchParameter.OrderCriteriaEnum.Descending)
+                db.AddSelectParameter("StatementDate", Value, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Descending)
                 db.DBSelectQuery(False, _ds, da)
 
             Case DBFindEnum.AfterDate
                 db.AddSelectParameter("BankAccountID", BankAccountID)
                 ' Ascending order puts the earliest statement after the given date first.
-                db.AddSelectParameter("StatementDate", Value, clDatabase.SearchParameter.ParamTestEnum.IsGreaterThan, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
+                db.AddSelectParameter("StatementDate", Value, clDatabase.SearchParameter.ParamTestEnum.GreaterThan, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
                 db.DBSelectQuery(False, _ds, da)
 
         End Select

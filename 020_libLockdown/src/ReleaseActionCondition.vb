@@ -284,9 +284,9 @@ Public Class ReleaseActionConditionList
 
         Select Case DBFindType
             Case DBFindEnum.ByEntityReleaseActionID
-                DB.AddSelectParameter("EntityReleaseActionID", Value, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0L)
+                DB.AddSelectParameter("EntityReleaseActionID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0L)
             Case DBFindEnum.ByReleaseActionConditionID
-                DB.AddSelectParameter("ReleaseActionConditionID", Value, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0L)
+                DB.AddSelectParameter("ReleaseActionConditionID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0L)
             ' Uses an InList test. BuildListString gives a suitable value: items with
             ' EntityReleaseActionID 5 and 7 produce "(-1,5,7)".
             Case DBFindEnum.ByEntityReleaseActionIDList

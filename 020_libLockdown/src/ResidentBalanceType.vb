@@ -169,7 +169,7 @@ Public Class ResidentBalanceTypeList
         Select Case Type
             Case DBFindEnum.AllActiveTypes
                 ' Loads only rows whose IsActive equals 1.
-                DB.DBSelectQuery(True, _ds, da, "IsActive", "1", clDatabase.SearchParameter.ParamTestEnum.EqualTo)
+                DB.DBSelectQuery(True, _ds, da, "IsActive", "1", clDatabase.SearchParameter.ParamTestEnum.Equal)
 
         End Select
 

@@ -128,45 +128,45 @@ Public Class ResidentEventList
         ' The date bounds are added before the Select Case, so every search type here is limited
         ' to the window. ByID returns nothing for an event posted outside it. A type with no Case
         ' fetches every event in the window.
-        db.AddSelectParameter("DatePosted", StartDate, clDatabase.SearchParameter.ParamTestEnum.GreaterThanEqualTo)
-        db.AddSelectParameter("DatePosted", EndDate, clDatabase.SearchParameter.ParamTestEnum.LessThanEqualTo)
+        db.AddSelectParameter("DatePosted", StartDate, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual)
+        db.AddSelectParameter("DatePosted", EndDate, clDatabase.SearchParameter.ParamTestEnum.LessThanOrEqual)
 
         Select Case Type
 
             Case DBFindEnum.ByID
-                db.AddSelectParameter("EventID", Value, clDatabase.SearchParameter.ParamTestEnum.Equals, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
+                db.AddSelectParameter("EventID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
 
             Case DBFindEnum.All
                 ' EventID > 0 is what gives All its ascending order by EventID.
                 db.AddSelectParameter("EventID", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThan, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
 
             Case DBFindEnum.ByEntityID
-                db.AddSelectParameter("EntityID", Value, clDatabase.SearchParameter.ParamTestEnum.Equals)
+                db.AddSelectParameter("EntityID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
 
             Case DBFindEnum.ByAction
-                db.AddSelectParameter("Action", Value, clDatabase.SearchParameter.ParamTestEnum.Equals)
+                db.AddSelectParameter("Action", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
             Case DBFindEnum.ByGUIDRef
-                db.AddSelectParameter("GUIDRef", Value, clDatabase.SearchParameter.ParamTestEnum.Equals)
+                db.AddSelectParameter("GUIDRef", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
             Case DBFindEnum.DebtLettersByEntityList
                 ' Group 1 joins the three Action tests with OR. The EntityID test is added outside
                 ' that group.
-                db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OperationOR)
-                db.AddSelectParameter("Action", ResidentEvent.Actions.SecondLetterSent, clDatabase.SearchParameter.ParamTestEnum.Equals, _
-                                      clDatabase.SearchParameter.OrderCriteriaEnum.NoOrder, False, 1)
-                db.AddSelectParameter("Action", ResidentEvent.Actions.ThirdLetterSent, clDatabase.SearchParameter.ParamTestEnum.Equals, _
-                      clDatabase.SearchParameter.OrderCriteriaEnum.NoOrder, False, 1)
-                db.AddSelectParameter("Action", ResidentEvent.Actions.MissedPaymentLetterSent, clDatabase.SearchParameter.ParamTestEnum.Equals, _
-                      clDatabase.SearchParameter.OrderCriteriaEnum.NoOrder, False, 1)
+                db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                db.AddSelectParameter("Action", ResidentEvent.Actions.SecondLetterSent, clDatabase.SearchParameter.ParamTestEnum.Equal, _
+                                      clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("Action", ResidentEvent.Actions.ThirdLetterSent, clDatabase.SearchParameter.ParamTestEnum.Equal, _
+                      clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("Action", ResidentEvent.Actions.MissedPaymentLetterSent, clDatabase.SearchParameter.ParamTestEnum.Equal, _
+                      clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
                 ' Value is used as an InList operand, for example the "(-1,5,9)" string from
                 ' BuildEntityIDList.
                 db.AddSelectParameter("EntityID", Value, clDatabase.SearchParameter.ParamTestEnum.InList)
 
             Case DBFindEnum.FirstDebtLettersNeedingPrinted
-                db.AddSelectParameter("PrintingStatus", ResidentEvent.PrintingStatusEnum.NotPrinted, clDatabase.SearchParameter.ParamTestEnum.Equals)
-                db.AddSelectParameter("Action", ResidentEvent.Actions.FirstLetterSent, clDatabase.SearchParameter.ParamTestEnum.Equals)
+                db.AddSelectParameter("PrintingStatus", ResidentEvent.PrintingStatusEnum.NotPrinted, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("Action", ResidentEvent.Actions.FirstLetterSent, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
 
         End Select
@@ -186,24 +186,24 @@ Public Class ResidentEventList
         If ClearRecords Then Clear()
         _iCurrentRow = 0
 
-        db.AddSelectParameter("DatePosted", StartDate, clDatabase.SearchParameter.ParamTestEnum.GreaterThanEqualTo)
-        db.AddSelectParameter("DatePosted", EndDate, clDatabase.SearchParameter.ParamTestEnum.LessThanEqualTo)
+        db.AddSelectParameter("DatePosted", StartDate, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual)
+        db.AddSelectParameter("DatePosted", EndDate, clDatabase.SearchParameter.ParamTestEnum.LessThanOrEqual)
 
         Select Case Type
 
             Case DBFindEnum.ByActionAndEntityList   'only gets events since the resident origianlly signed up
                 db.AddJoinParameter("ResidentEvents.EntityID", "Entities.EntityID")
                 ' Only events posted after the entity's DateClosed are kept.
-                db.AddSelectParameter("ResidentEvents.DatePosted > Entities.DateClosed", 0, clDatabase.SearchParameter.ParamTestEnum.Expression)
-                db.AddSelectParameter("ResidentEvents.Action", Value, clDatabase.SearchParameter.ParamTestEnum.Equals)
+                db.AddSelectParameter("ResidentEvents.DatePosted > Entities.DateClosed", 0, clDatabase.SearchParameter.ParamTestEnum.Passthrough)
+                db.AddSelectParameter("ResidentEvents.Action", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 db.AddSelectParameter("ResidentEvents.EntityID", Value2, clDatabase.SearchParameter.ParamTestEnum.InList)
 
             ' This builds the same query as ByActionAndEntityList: Value is the action and Value2
             ' is the entity id list.
             Case DBFindEnum.DebtLetterReprinting    'only gets events since the resident origianlly signed up
                 db.AddJoinParameter("ResidentEvents.EntityID", "Entities.EntityID")
-                db.AddSelectParameter("ResidentEvents.DatePosted > Entities.DateClosed", 0, clDatabase.SearchParameter.ParamTestEnum.Expression)
-                db.AddSelectParameter("ResidentEvents.Action", Value, clDatabase.SearchParameter.ParamTestEnum.Equals)
+                db.AddSelectParameter("ResidentEvents.DatePosted > Entities.DateClosed", 0, clDatabase.SearchParameter.ParamTestEnum.Passthrough)
+                db.AddSelectParameter("ResidentEvents.Action", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 db.AddSelectParameter("ResidentEvents.EntityID", Value2, clDatabase.SearchParameter.ParamTestEnum.InList)
 
         End Select
@@ -223,9 +223,9 @@ Public Class ResidentEventList
 
         Select Case Type
             Case DBFindEnum.ByEntityIDActionAndDatePosted
-                db.AddSelectParameter("EntityID", Value, clDatabase.SearchParameter.ParamTestEnum.Equals)
-                db.AddSelectParameter("Action", Value2, clDatabase.SearchParameter.ParamTestEnum.Equals)
-                db.AddSelectParameter("DatePosted", Value3, clDatabase.SearchParameter.ParamTestEnum.Equals)
+                db.AddSelectParameter("EntityID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("Action", Value2, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("DatePosted", Value3, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
         End Select
 

@@ -46,34 +46,34 @@ Inherits TableCollectionBase(Of ResidentInvoiceDetail)
 
         ' The date range applies to every find type, including ByID. A record created outside the
         ' range is not loaded.
-        db.AddSelectParameter("DateCreated", StartDate, SearchParameter.ParamTestEnum.IsGreatorOrEqual)
-        db.AddSelectParameter("DateCreated", EndDate, SearchParameter.ParamTestEnum.IsLessOrEqual)
+        db.AddSelectParameter("DateCreated", StartDate, SearchParameter.ParamTestEnum.GreaterThanOrEqual)
+        db.AddSelectParameter("DateCreated", EndDate, SearchParameter.ParamTestEnum.LessThanOrEqual)
         Select Case FindType
             Case DBFind1Enum.ByID
-                db.AddSelectParameter("ResidentInvoiceDetailID", Value, SearchParameter.ParamTestEnum.IsEqual)
+                db.AddSelectParameter("ResidentInvoiceDetailID", Value, SearchParameter.ParamTestEnum.Equal)
 
             Case DBFind1Enum.ByResidentEntityID
-                db.AddSelectParameter("ResidentEntityID", Value, SearchParameter.ParamTestEnum.IsEqual)
+                db.AddSelectParameter("ResidentEntityID", Value, SearchParameter.ParamTestEnum.Equal)
 
             Case DBFind1Enum.ByInvoiceID
-                db.AddSelectParameter("InvoiceID", Value, SearchParameter.ParamTestEnum.IsEqual)
+                db.AddSelectParameter("InvoiceID", Value, SearchParameter.ParamTestEnum.Equal)
 
             Case DBFind1Enum.ByGUIDRef
-                db.AddSelectParameter("GUIDRef", Value, SearchParameter.ParamTestEnum.IsEqual)
+                db.AddSelectParameter("GUIDRef", Value, SearchParameter.ParamTestEnum.Equal)
 
             Case DBFind1Enum.BySigningUserID
-                db.AddSelectParameter("SigningUserID", Value, SearchParameter.ParamTestEnum.IsEqual)
+                db.AddSelectParameter("SigningUserID", Value, SearchParameter.ParamTestEnum.Equal)
 
             Case DBFind1Enum.ByResidentNotConfirmed
-                db.AddSelectParameter("ResidentEntityID", Value, SearchParameter.ParamTestEnum.IsEqual)
+                db.AddSelectParameter("ResidentEntityID", Value, SearchParameter.ParamTestEnum.Equal)
                 ' A DateConfirmed of 1/1/1900 is taken to mean unconfirmed. The results are sorted
                 ' newest first, by DateConfirmed and then by DateCreated.
-                db.AddSelectParameter("DateConfirmed", #1/1/1900#, SearchParameter.ParamTestEnum.IsEqual, SearchParameter.OrderCriteriaEnum.OrderDescending)
+                db.AddSelectParameter("DateConfirmed", #1/1/1900#, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Descending)
                 ' IsAnything only adds the DateCreated sort order and does not narrow the results.
-                db.AddSelectParameter("DateCreated", Nothing, SearchParameter.ParamTestEnum.IsAnything, SearchParameter.OrderCriteriaEnum.OrderDescending)
+                db.AddSelectParameter("DateCreated", Nothing, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Descending)
 
             Case DBFind1Enum.ByResidentEntityIDList
-                db.AddSelectParameter("ResidentEntityID", Value, SearchParameter.ParamTestEnum.IsInList)
+                db.AddSelectParameter("ResidentEntityID", Value, SearchParameter.ParamTestEnum.InList)
 
         End Select
 
@@ -97,12 +97,12 @@ Inherits TableCollectionBase(Of ResidentInvoiceDetail)
         If ClearRecords Then Clear()
         _iCurrentRow = 0
 
-        db.AddSelectParameter("DateCreated", StartDate, SearchParameter.ParamTestEnum.IsGreatorOrEqual)
-        db.AddSelectParameter("DateCreated", EndDate, SearchParameter.ParamTestEnum.IsLessOrEqual)
+        db.AddSelectParameter("DateCreated", StartDate, SearchParameter.ParamTestEnum.GreaterThanOrEqual)
+        db.AddSelectParameter("DateCreated", EndDate, SearchParameter.ParamTestEnum.LessThanOrEqual)
         Select Case FindType
             Case DBFind2Enum.ByResidentEntityIDAndInvoiceID
-                db.AddSelectParameter("ResidentEntityID", Value1, SearchParameter.ParamTestEnum.IsEqual)
-                db.AddSelectParameter("InvoiceID", Value2, SearchParameter.ParamTestEnum.IsEqual)
+                db.AddSelectParameter("ResidentEntityID", Value1, SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("InvoiceID", Value2, SearchParameter.ParamTestEnum.Equal)
 
         End Select
         db.DBSelectQuery(ClearRecords, _ds, da)

@@ -79,8 +79,8 @@ Public Class ResidentPropertyList
         ' Parameters build up on the shared Database object until DBSelectQuery runs in the
         ' five-argument DBFind. This adds a DatePosted range on top of whatever that Type adds.
         With Globals.GlobalSettings.Database
-            .AddSelectParameter("DatePosted", DateStart, SearchParameter.ParamTestEnum.GreaterEqual)
-            .AddSelectParameter("DatePosted", DateEnd, SearchParameter.ParamTestEnum.LessEqual)
+            .AddSelectParameter("DatePosted", DateStart, SearchParameter.ParamTestEnum.GreaterThanOrEqual)
+            .AddSelectParameter("DatePosted", DateEnd, SearchParameter.ParamTestEnum.LessThanOrEqual)
         End With
         DBFind(Clearrecords, Type, Value, Value1, InventoryEntityID)
     End Function
@@ -89,8 +89,8 @@ Public Class ResidentPropertyList
         With Globals.GlobalSettings.Database
 
             ' This DateReceived range is added for every Type, not only ByGroupIDNLV.
-            .AddSelectParameter("DateReceived", DateStart, SearchParameter.ParamTestEnum.GreaterEqual)
-            .AddSelectParameter("DateReceived", DateEnd, SearchParameter.ParamTestEnum.LessEqual)
+            .AddSelectParameter("DateReceived", DateStart, SearchParameter.ParamTestEnum.GreaterThanOrEqual)
+            .AddSelectParameter("DateReceived", DateEnd, SearchParameter.ParamTestEnum.LessThanOrEqual)
 
             Select Case Type
                 Case DBFindEnum.ByGroupIDNLV
@@ -104,23 +104,23 @@ Public Class ResidentPropertyList
                     .AddSelectParameter("DateReleased", "1/1/1800", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 1)
                     ' Group 2 is joined under group 1 with OR. An item qualifies when DateReleased
                     ' equals the 1/1/1800 value or both group 2 conditions hold.
-                    .AddSelectGroup(2, 1, SearchParameterGroup.LogicalOperationEnum.catOr)
+                    .AddSelectGroup(2, 1, SearchParameterGroup.LogicalOperationEnum.OrOperation)
 
-                    .AddSelectParameter("DateReleased", DateStart, SearchParameter.ParamTestEnum.Greater, SearchParameter.OrderCriteriaEnum.None, False, 2)
+                    .AddSelectParameter("DateReleased", DateStart, SearchParameter.ParamTestEnum.GreaterThan, SearchParameter.OrderCriteriaEnum.None, False, 2)
                     ' This column-to-column comparison is passed as raw text with the Custom test,
                     ' so the value 0 is not what is compared.
-                    .AddSelectParameter(" DateReceived > DateReleased", 0, SearchParameter.ParamTestEnum.Custom, SearchParameter.OrderCriteriaEnum.None, False, 2)
+                    .AddSelectParameter(" DateReceived > DateReleased", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, 2)
 
                     ' Style 112 converts the date to yyyymmdd text, so items sort by the day they
                     ' were received and the time of day is ignored.
-                    .AddSelectParameter("convert(varchar, DateReceived,112)", "", SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("convert(varchar, DateReceived,112)", "", SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
 
-                    .AddSelectParameter("Entities.Location1", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("Entities.LastName", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("Entities.FirstName", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("Entities.Location2", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("Entities.Location3", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("Entities.Location4", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("Entities.Location1", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("Entities.LastName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("Entities.FirstName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("Entities.Location2", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("Entities.Location3", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("Entities.Location4", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
 
                     Exit Select
             End Select
@@ -147,88 +147,88 @@ Public Class ResidentPropertyList
 
                 Case DBFindEnum.All
                     .AddSelectParameter("IsPropertyDeleted", 0, SearchParameter.ParamTestEnum.Equal)
-                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
 
                 Case DBFindEnum.AllByDateFacilityReceived
                     .AddSelectParameter("IsPropertyDeleted", 0, SearchParameter.ParamTestEnum.Equal)
-                    .AddSelectParameter("DateFacilityReceived", Value, SearchParameter.ParamTestEnum.GreaterEqual)
-                    .AddSelectParameter("DateFacilityReceived", Value1, SearchParameter.ParamTestEnum.LessEqual)
-                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("DateFacilityReceived", Value, SearchParameter.ParamTestEnum.GreaterThanOrEqual)
+                    .AddSelectParameter("DateFacilityReceived", Value1, SearchParameter.ParamTestEnum.LessThanOrEqual)
+                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
 
                 Case DBFindEnum.AllActive
                     .AddSelectParameter("IsPropertyDeleted", 0, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal)
-                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
 
                 Case DBFindEnum.AllUnassignedByGroupListInvList
                     .AddSelectParameter("IsPropertyDeleted", 0, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal)
-                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
                     .AddSelectParameter("EntityID", 0, SearchParameter.ParamTestEnum.Equal)
                     ' Value and Value1 are both matched with an In test, so each must be a list
                     ' and not a single ID.
-                    .AddSelectParameter("PropertyGroupID", Value, SearchParameter.ParamTestEnum.In)
-                    .AddSelectParameter("InventoryEntityID", Value1, SearchParameter.ParamTestEnum.In)
+                    .AddSelectParameter("PropertyGroupID", Value, SearchParameter.ParamTestEnum.InList)
+                    .AddSelectParameter("InventoryEntityID", Value1, SearchParameter.ParamTestEnum.InList)
 
                 Case DBFindEnum.AllUnassignedByGroup
                     .AddSelectParameter("IsPropertyDeleted", 0, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal)
-                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
                     .AddSelectParameter("EntityID", 0, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("PropertyGroupID", Value, SearchParameter.ParamTestEnum.Equal)
 
                 Case DBFindEnum.AllUnassigned
                     .AddSelectParameter("IsPropertyDeleted", 0, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal)
-                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
                     .AddSelectParameter("EntityID", 0, SearchParameter.ParamTestEnum.Equal)
 
                 Case DBFindEnum.AllActiveAssigned
                     .AddSelectParameter("IsPropertyDeleted", 0, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal)
-                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("EntityID", 0, SearchParameter.ParamTestEnum.Greater)
+                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("EntityID", 0, SearchParameter.ParamTestEnum.GreaterThan)
 
                 Case DBFindEnum.AllActiveUnassigned
                     .AddSelectParameter("IsPropertyDeleted", 0, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal)
-                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
                     .AddSelectParameter("EntityID", 0, SearchParameter.ParamTestEnum.Equal)
 
                 Case DBFindEnum.AllUnassignedIncludeInactive
                     .AddSelectParameter("IsPropertyDeleted", 0, SearchParameter.ParamTestEnum.Equal)
-                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
                     .AddSelectParameter("EntityID", 0, SearchParameter.ParamTestEnum.Equal)
 
                 Case DBFindEnum.AllAssigned
                     .AddSelectParameter("IsPropertyDeleted", 0, SearchParameter.ParamTestEnum.Equal)
-                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("EntityID", 0, SearchParameter.ParamTestEnum.Greater)
+                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("EntityID", 0, SearchParameter.ParamTestEnum.GreaterThan)
 
                 Case DBFindEnum.ByEntityID
                     .AddSelectParameter("IsPropertyDeleted", 0, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("EntityID", Value, SearchParameter.ParamTestEnum.Equal)
-                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("DateReceived", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("DateReceived", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
 
                 Case DBFindEnum.ByEntityIDActive
                     .AddSelectParameter("IsPropertyDeleted", 0, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("EntityID", Value, SearchParameter.ParamTestEnum.Equal)
-                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("DateReceived", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("DateReceived", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
 
                 Case DBFindEnum.ByEntityIDReleased
                     .AddSelectParameter("IsPropertyDeleted", 0, SearchParameter.ParamTestEnum.Equal)
@@ -236,70 +236,70 @@ Public Class ResidentPropertyList
                     .AddSelectParameter("IsRetired", 0, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("IsReturned", 0, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("EntityID", Value, SearchParameter.ParamTestEnum.Equal)
-                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("DateReleased", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("DateReleased", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
 
                 Case DBFindEnum.ByGroupAndEntityID
                     .AddSelectParameter("IsPropertyDeleted", 0, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("EntityID", Value1, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("PropertyGroupID", Value, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal)
-                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("DateReceived", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("DateReceived", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
 
                 Case DBFindEnum.ByPropertyID
                     .AddSelectParameter("IsPropertyDeleted", 0, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("ResidentPropertyID", Value, SearchParameter.ParamTestEnum.Equal)
-                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
 
                 Case DBFindEnum.ByGroupID
                     .AddSelectParameter("IsPropertyDeleted", 0, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("PropertyGroupID", Value, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal)
-                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("DateFacilityReceived", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("DateFacilityReceived", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
 
                 Case DBFindEnum.ByGroupIDAssigned
                     .AddSelectParameter("IsPropertyDeleted", 0, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("PropertyGroupID", Value, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal)
-                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("DateFacilityReceived", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("EntityID", 0, SearchParameter.ParamTestEnum.Greater)
+                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("DateFacilityReceived", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("EntityID", 0, SearchParameter.ParamTestEnum.GreaterThan)
 
                 Case DBFindEnum.ByGroupIDUnassigned
                     .AddSelectParameter("IsPropertyDeleted", 0, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("PropertyGroupID", Value, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal)
-                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("DateFacilityReceived", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("DateFacilityReceived", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
                     .AddSelectParameter("EntityID", 0, SearchParameter.ParamTestEnum.Equal)
 
                 Case DBFindEnum.ByGroupIDUnassignedIncludeInactive
                     .AddSelectParameter("IsPropertyDeleted", 0, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("PropertyGroupID", Value, SearchParameter.ParamTestEnum.Equal)
-                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("DateFacilityReceived", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("DateFacilityReceived", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
                     .AddSelectParameter("EntityID", 0, SearchParameter.ParamTestEnum.Equal)
 
                 Case DBFindEnum.ByItemNumber
                     .AddSelectParameter("IsPropertyDeleted", 0, SearchParameter.ParamTestEnum.Equal)
                     ' This is a Like match, so any wildcards come from the caller. Only unassigned
                     ' active items match.
-                    .AddSelectParameter("ItemNumber", Value, SearchParameter.ParamTestEnum.Like, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemNumber", Value, SearchParameter.ParamTestEnum.LikeString, SearchParameter.OrderCriteriaEnum.Ascending)
                     .AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("EntityID", 0, SearchParameter.ParamTestEnum.Equal)
 
                 Case DBFindEnum.ByItemNumberAssigned
                     .AddSelectParameter("IsPropertyDeleted", 0, SearchParameter.ParamTestEnum.Equal)
-                    .AddSelectParameter("ItemNumber", Value, SearchParameter.ParamTestEnum.Like, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemNumber", Value, SearchParameter.ParamTestEnum.LikeString, SearchParameter.OrderCriteriaEnum.Ascending)
                     .AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal)
                     ' Unlike the other assigned cases, this one accepts any EntityID other than 0.
                     .AddSelectParameter("EntityID", 0, SearchParameter.ParamTestEnum.NotEqual)
@@ -308,8 +308,8 @@ Public Class ResidentPropertyList
                     .AddSelectParameter("IsPropertyDeleted", 0, SearchParameter.ParamTestEnum.Equal)
                     ' Neither IsActive nor EntityID is checked here, so items in any state come
                     ' back.
-                    .AddSelectParameter("Location1", Value, SearchParameter.ParamTestEnum.Like)
-                    .AddSelectParameter("Location2", Value1, SearchParameter.ParamTestEnum.Like)
+                    .AddSelectParameter("Location1", Value, SearchParameter.ParamTestEnum.LikeString)
+                    .AddSelectParameter("Location2", Value1, SearchParameter.ParamTestEnum.LikeString)
 
                 Case DBFindEnum.ByTransactionID
                     .AddSelectParameter("IsPropertyDeleted", 0, SearchParameter.ParamTestEnum.Equal)
@@ -319,31 +319,31 @@ Public Class ResidentPropertyList
                     .AddSelectParameter("IsPropertyDeleted", 0, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("PropertyGroupID", Value, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("ItemNumber", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
 
                 Case DBFindEnum.ByEntityIDRetired
                     .AddSelectParameter("IsPropertyDeleted", 0, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("IsRetired", 1, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("EntityID", Value, SearchParameter.ParamTestEnum.Equal)
-                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("DateRetired", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("DateRetired", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
 
                 Case DBFindEnum.ByEntityIDReturned
                     .AddSelectParameter("IsPropertyDeleted", 0, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("IsReturned", 1, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("EntityID", Value, SearchParameter.ParamTestEnum.Equal)
-                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("DateReturned", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("DateReturned", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
 
                 Case DBFindEnum.ByGUIDReference
                     .AddSelectParameter("IsPropertyDeleted", 0, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("GUIDReference", Value, SearchParameter.ParamTestEnum.Equal)
-                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemNumber", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("ItemDescription", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
 
                 Case DBFindEnum.ByGUIDReceiveBatch
                     .AddSelectParameter("IsPropertyDeleted", 0, SearchParameter.ParamTestEnum.Equal)
@@ -370,7 +370,7 @@ Public Class ResidentPropertyList
                     .AddSelectParameter("IsReturned", 0, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal)
                     .AddSelectParameter("ItemNumber", Value, SearchParameter.ParamTestEnum.Equal)
-                    .AddSelectParameter("DateReceived", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Descending)
+                    .AddSelectParameter("DateReceived", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Descending)
 
             End Select
 

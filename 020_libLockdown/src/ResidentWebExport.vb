@@ -75,7 +75,7 @@ Public Class ResidentWebExport
             RestrictedResidents.dbfind(RestrictionList.DBFindEnum.ByID, GlobalSettings.UserOptions.PrimaryResidentRestriction(""))
         End If
         If RestrictedResidents.Count > 0 Then
-            Residents.DBFindByRestriction(False, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident, Nothing, Nothing, RestrictedResidents, clDatabase.SearchParameterGroup.LogicalOperationEnum.AND_Operation)
+            Residents.DBFindByRestriction(False, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident, Nothing, Nothing, RestrictedResidents, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
         Else
             Residents.DBFind(False, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident)
         End If
@@ -182,13 +182,13 @@ Public Class ResidentWebExport
             If Restrictions IsNot Nothing Then
                 If Not GlobalSettings.UserOptions.ResidentXMLCacheClosedAccounts("") Then
                     Dim InactiveResidents As New FinancialEntityList
-                    InactiveResidents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.InactiveGroup, FinancialEntity.EntityGroupEnum.Resident, Nothing, Nothing, Restrictions, False, clDatabase.SearchParameterGroup.LogicalOperationEnum.AND_Operation, True, True)
+                    InactiveResidents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.InactiveGroup, FinancialEntity.EntityGroupEnum.Resident, Nothing, Nothing, Restrictions, False, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation, True, True)
                     InactiveResidents.CopyInto(Residents.BaseDataset, "", DataViewRowState.CurrentRows)
                 Else
                     'If we aren't re-caching the closed accounts list, and the time is now passed the scheduled clear hour,
                     '  then clear the list.  Then, if the list is unpopulated, populate it.  While we're at it, remove any which have re-opened.
                     If DateTime.Now.Subtract(_LastClosedAccountLoad).TotalHours > 24 OrElse (DateTime.Now.Subtract(_LastClosedAccountLoad).TotalHours > 1 And DateTime.Now.Hour = 2) Then
-                        _ClosedAccountCache.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.InactiveGroup, FinancialEntity.EntityGroupEnum.Resident, Nothing, Nothing, Restrictions, False, clDatabase.SearchParameterGroup.LogicalOperationEnum.AND_Operation, True, True)
+                        _ClosedAccountCache.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.InactiveGroup, FinancialEntity.EntityGroupEnum.Resident, Nothing, Nothing, Restrictions, False, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation, True, True)
                         _LastClosedAccountLoad = DateTime.Now
                         EventLogEntry(Me.GetType, "Resident export loaded " & _ClosedAccountCache.Count & " accounts into the cache.", EventLogType.Information)
                     End If

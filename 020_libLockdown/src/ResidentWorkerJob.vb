@@ -174,26 +174,26 @@ Public Class ResidentWorkerJobList
                 objDB.AddSelectParameter("JobID", 0, clDatabase.SearchParameter.ParamTestEnum.GREATERTHAN, clDatabase.SearchParameter.OrderCriteriaEnum.NONE, False, 0)
             Case DBFindEnum.AllActive
                 objDB.AddSelectParameter("JobID", 0, clDatabase.SearchParameter.ParamTestEnum.GREATERTHAN, clDatabase.SearchParameter.OrderCriteriaEnum.NONE, False, 0)
-                objDB.AddSelectParameter("ISActive", 1, clDatabase.SearchParameter.ParamTestEnum.EQUALS, clDatabase.SearchParameter.OrderCriteriaEnum.NONE, False, 0)
+                objDB.AddSelectParameter("ISActive", 1, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.NONE, False, 0)
             Case DBFindEnum.ByName
-                objDB.AddSelectParameter("Name", Value, clDatabase.SearchParameter.ParamTestEnum.EQUALS, clDatabase.SearchParameter.OrderCriteriaEnum.NONE, False, 0)
+                objDB.AddSelectParameter("Name", Value, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.NONE, False, 0)
             Case DBFindEnum.ByJobID
-                objDB.AddSelectParameter("JobID", Value, clDatabase.SearchParameter.ParamTestEnum.EQUALS, clDatabase.SearchParameter.OrderCriteriaEnum.NONE, False, 0)
+                objDB.AddSelectParameter("JobID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.NONE, False, 0)
             Case DBFindEnum.AllByFacility
                 ' Group 1 joins its parameters with OR, so the search returns this facility's jobs
                 ' plus those with FacilityID 0, which is also the default for a new job.
-                objDB.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OR_LO)
-                objDB.AddSelectParameter("FacilityID", Value, clDatabase.SearchParameter.ParamTestEnum.EQUALS, clDatabase.SearchParameter.OrderCriteriaEnum.NONE, False, 1)
-                objDB.AddSelectParameter("FacilityID", "0", clDatabase.SearchParameter.ParamTestEnum.EQUALS, clDatabase.SearchParameter.OrderCriteriaEnum.NONE, False, 1)
+                objDB.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                objDB.AddSelectParameter("FacilityID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.NONE, False, 1)
+                objDB.AddSelectParameter("FacilityID", "0", clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.NONE, False, 1)
             Case DBFindEnum.AllActiveByFacility
                 ' IsActive sits outside group 1, so only active jobs from this facility or
                 ' facility 0 are returned.
-                objDB.AddSelectParameter("IsActive", "1", clDatabase.SearchParameter.ParamTestEnum.EQUALS, clDatabase.SearchParameter.OrderCriteriaEnum.NONE, False, 0)
-                objDB.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OR_LO)
-                objDB.AddSelectParameter("FacilityID", Value, clDatabase.SearchParameter.ParamTestEnum.EQUALS, clDatabase.SearchParameter.OrderCriteriaEnum.NONE, False, 1)
-                objDB.AddSelectParameter("FacilityID", "0", clDatabase.SearchParameter.ParamTestEnum.EQUALS, clDatabase.SearchParameter.OrderCriteriaEnum.NONE, False, 1)
+                objDB.AddSelectParameter("IsActive", "1", clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.NONE, False, 0)
+                objDB.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                objDB.AddSelectParameter("FacilityID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.NONE, False, 1)
+                objDB.AddSelectParameter("FacilityID", "0", clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.NONE, False, 1)
             Case DBFindEnum.ByJobIDList
-                objDB.AddSelectParameter("JobID", Value, clDatabase.SearchParameter.ParamTestEnum.IN_LIST, clDatabase.SearchParameter.OrderCriteriaEnum.NONE, False, 0)
+                objDB.AddSelectParameter("JobID", Value, clDatabase.SearchParameter.ParamTestEnum.InList, clDatabase.SearchParameter.OrderCriteriaEnum.NONE, False, 0)
         End Select
         ' With ClearRecords False the rows found are added to those already loaded.
         objDB.DBSelectQuery(ClearRecords, _ds, da)
@@ -240,7 +240,7 @@ Public Class ResidentWorkerJobList
 
     End Function
 
-    Default Protected Overloads Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
+    Protected Overloads Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
         Get
             Return Item(index)
         End Get

@@ -71,16 +71,16 @@ Public Class RestrictionAssignmentList
                 Case DBFindDatesEnum.Assigned
                     ' Both bounds are inclusive; a row dated exactly StartDate or EndDate is
                     ' returned.
-                    Call .AddSelectParameter("DateAssigned", EndDate.ToString, ParamTestEnum.LessOrEqual)
-                    Call .AddSelectParameter("DateAssigned", StartDate.ToString, ParamTestEnum.GreaterOrEqual)
+                    Call .AddSelectParameter("DateAssigned", EndDate.ToString, ParamTestEnum.LessThanOrEqual)
+                    Call .AddSelectParameter("DateAssigned", StartDate.ToString, ParamTestEnum.GreaterThanOrEqual)
                 Case DBFindDatesEnum.Removed
-                    Call .AddSelectParameter("RemovedOn", EndDate.ToString, ParamTestEnum.LessOrEqual)
-                    Call .AddSelectParameter("RemovedOn", StartDate.ToString, ParamTestEnum.GreaterOrEqual)
+                    Call .AddSelectParameter("RemovedOn", EndDate.ToString, ParamTestEnum.LessThanOrEqual)
+                    Call .AddSelectParameter("RemovedOn", StartDate.ToString, ParamTestEnum.GreaterThanOrEqual)
                 Case DBFindDatesEnum.ActiveThrough
-                    Call .AddSelectParameter("DateAssigned", EndDate.ToString, ParamTestEnum.LessOrEqual)
+                    Call .AddSelectParameter("DateAssigned", EndDate.ToString, ParamTestEnum.LessThanOrEqual)
 
-                    Call .AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndJoin)
-                    Call .AddSelectParameter("RemovedOn", StartDate.ToString, ParamTestEnum.GreaterOrEqual, , , 1)
+                    Call .AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
+                    Call .AddSelectParameter("RemovedOn", StartDate.ToString, ParamTestEnum.GreaterThanOrEqual, , , 1)
                     ' 1900-01-01 in RemovedOn marks an assignment that was never removed; every
                     ' Active search below tests for it. Both RemovedOn tests go in group 1 so they
                     ' form one condition: removed on or after StartDate, or not removed at all.
@@ -111,7 +111,7 @@ Public Class RestrictionAssignmentList
                 Case DBFindEnum.AllActive
                     Call .AddSelectParameter("RemovedOn", New Date(1900, 1, 1), ParamTestEnum.Equal)
                     ' ID >= 0 matches every stored row, so only the RemovedOn test filters.
-                    Call .DBSelectQuery(ClearRecords, _ds, cmd, "RestrictionAssignmentID", "0", ParamTestEnum.GreaterThanEqual)
+                    Call .DBSelectQuery(ClearRecords, _ds, cmd, "RestrictionAssignmentID", "0", ParamTestEnum.GreaterThanOrEqual)
 
                 Case DBFindEnum.ByRestrictionIDActive
                     Call .AddSelectParameter("RemovedOn", New Date(1900, 1, 1), ParamTestEnum.Equal)
@@ -130,7 +130,7 @@ Public Class RestrictionAssignmentList
                     Call .AddSelectParameter("IsAutoRemove", True, ParamTestEnum.Equal)
                     ' Active assignments flagged for automatic removal whose removal date is today
                     ' or earlier.
-                    Call .AddSelectParameter("DateRemove", DateToday, ParamTestEnum.LessOrEqual)
+                    Call .AddSelectParameter("DateRemove", DateToday, ParamTestEnum.LessThanOrEqual)
 
                     Call .DBSelectQuery(ClearRecords, _ds, cmd)
 
@@ -157,8 +157,8 @@ Public Class RestrictionAssignmentList
 
                     Call .AddSelectParameter("RestrictionID", Value, ParamTestEnum.Equal)
                     ' Sort keys are added from most to least significant.
-                    Call .AddSelectParameter("SSNPrefix", 0, ParamTestEnum.Include, OrderCriteriaEnum.Ascending)
-                    Call .AddSelectParameter("SSN", 0, ParamTestEnum.Include, OrderCriteriaEnum.Ascending)
+                    Call .AddSelectParameter("SSNPrefix", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Ascending)
+                    Call .AddSelectParameter("SSN", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Ascending)
 
                     Call .DBSelectQuery(ClearRecords, _ds, cmd)
 
@@ -166,8 +166,8 @@ Public Class RestrictionAssignmentList
                     Call .AddJoinParameter("RestrictionAssignments.EntityID", "Entities.EntityID")
 
                     Call .AddSelectParameter("RestrictionID", Value, ParamTestEnum.Equal)
-                    Call .AddSelectParameter("LastName", 0, ParamTestEnum.Include, OrderCriteriaEnum.Ascending)
-                    Call .AddSelectParameter("FirstName", 0, ParamTestEnum.Include, OrderCriteriaEnum.Ascending)
+                    Call .AddSelectParameter("LastName", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Ascending)
+                    Call .AddSelectParameter("FirstName", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Ascending)
 
                     Call .DBSelectQuery(ClearRecords, _ds, cmd)
 
@@ -177,12 +177,12 @@ Public Class RestrictionAssignmentList
                     Call .AddSelectParameter("RestrictionID", Value, ParamTestEnum.Equal)
                     ' Location1 to Location4 order by housing location, then LastName and
                     ' FirstName break ties within a location.
-                    Call .AddSelectParameter("Location1", 0, ParamTestEnum.Include, OrderCriteriaEnum.Ascending)
-                    Call .AddSelectParameter("Location2", 0, ParamTestEnum.Include, OrderCriteriaEnum.Ascending)
-                    Call .AddSelectParameter("Location3", 0, ParamTestEnum.Include, OrderCriteriaEnum.Ascending)
-                    Call .AddSelectParameter("Location4", 0, ParamTestEnum.Include, OrderCriteriaEnum.Ascending)
-                    Call .AddSelectParameter("LastName", 0, ParamTestEnum.Include, OrderCriteriaEnum.Ascending)
-                    Call .AddSelectParameter("FirstName", 0, ParamTestEnum.Include, OrderCriteriaEnum.Ascending)
+                    Call .AddSelectParameter("Location1", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Ascending)
+                    Call .AddSelectParameter("Location2", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Ascending)
+                    Call .AddSelectParameter("Location3", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Ascending)
+                    Call .AddSelectParameter("Location4", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Ascending)
+                    Call .AddSelectParameter("LastName", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Ascending)
+                    Call .AddSelectParameter("FirstName", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Ascending)
 
                     Call .DBSelectQuery(ClearRecords, _ds, cmd)
 

@@ -51,22 +51,22 @@ Public Class RestrictionLimitList
 
         Select Case Type
             Case DBFindEnum.ByID
-                db.DBSelectQuery(True, _ds, adapter, "RestrictionLimitID", Value, SearchParameter.ParamTestEnum.EqualsTest)
+                db.DBSelectQuery(True, _ds, adapter, "RestrictionLimitID", Value, SearchParameter.ParamTestEnum.Equal)
 
             Case DBFindEnum.All
                 ' Only rows with RestrictionLimitID above zero are loaded, so zero or negative
                 ' IDs are never returned.
-                db.DBSelectQuery(True, _ds, adapter, "RestrictionLimitID", "0", SearchParameter.ParamTestEnum.GreaterThanTest)
+                db.DBSelectQuery(True, _ds, adapter, "RestrictionLimitID", "0", SearchParameter.ParamTestEnum.GreaterThan)
 
             Case DBFindEnum.ByRestrictionID
-                db.DBSelectQuery(True, _ds, adapter, "RestrictionID", Value, SearchParameter.ParamTestEnum.EqualsTest)
+                db.DBSelectQuery(True, _ds, adapter, "RestrictionID", Value, SearchParameter.ParamTestEnum.Equal)
 
             Case DBFindEnum.InvolvesProducts
                 ' This OR group loads rows whose ProductID or PropertyGroupID is above zero.
                 ' Rows set only by ProductGroupID are not included.
-                db.AddSelectGroup(0, SearchParameterGroup.LogicalOperationEnum.lOr)
-                db.AddSelectParameter("ProductID", 0, SearchParameter.ParamTestEnum.GreaterThanTest, SearchParameter.OrderCriteriaEnum.NotUsedForOrdering, False, 1)
-                db.AddSelectParameter("PropertyGroupID", 0, SearchParameter.ParamTestEnum.GreaterThanTest, SearchParameter.OrderCriteriaEnum.NotUsedForOrdering, False, 1)
+                db.AddSelectGroup(0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                db.AddSelectParameter("ProductID", 0, SearchParameter.ParamTestEnum.GreaterThan, SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("PropertyGroupID", 0, SearchParameter.ParamTestEnum.GreaterThan, SearchParameter.OrderCriteriaEnum.None, False, 1)
                 db.DBSelectQuery(True, _ds, adapter)
 
 

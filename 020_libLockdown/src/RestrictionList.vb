@@ -79,12 +79,12 @@ Public Class RestrictionList
             Case DBFindEnum.ByID
                 DB.DBSelectQuery(ClearRecords, _ds, DBAdapter, "RestrictionID", Value)
             Case DBFindEnum.ByIDList
-                DB.DBSelectQuery(ClearRecords, _ds, DBAdapter, "RestrictionID", Value, SearchParameter.ParamTestEnum.AnyOf)
+                DB.DBSelectQuery(ClearRecords, _ds, DBAdapter, "RestrictionID", Value, SearchParameter.ParamTestEnum.InList)
             Case DBFindEnum.ActiveByIDList
                 ' Every criterion is added to the shared GlobalSettings.Database object first.
                 ' DBSelectQuery must come last in each case, after all parameters are added.
                 DB.AddSelectParameter("IsActive", "1")
-                DB.AddSelectParameter("RestrictionID", Value, SearchParameter.ParamTestEnum.AnyOf)
+                DB.AddSelectParameter("RestrictionID", Value, SearchParameter.ParamTestEnum.InList)
                 DB.DBSelectQuery(ClearRecords, _ds, DBAdapter)
             Case DBFindEnum.All
                 ' IDs of 0 or below, including unsaved local rows, are left out.
@@ -110,7 +110,7 @@ Public Class RestrictionList
                 DB.AddSelectParameter("IsActive", "1")
                 DB.AddSelectParameter("AutoPostEnabled", "1")
                 ' start of OR conditional
-                DB.AddSelectGroup(GroupID:=1, LogicalOperation:=SearchParameterGroup.LogicalOperationEnum.OR_Op)
+                DB.AddSelectGroup(GroupID:=1, LogicalOperation:=SearchParameterGroup.LogicalOperationEnum.OrOperation)
                 ' The two FacilityID tests in group 1 are joined by OR, so rows with FacilityID 0
                 ' come back along with the given facility's rows.
                 DB.AddSelectParameter("FacilityID", Value, GroupID:=1)
@@ -119,13 +119,13 @@ Public Class RestrictionList
             Case DBFindEnum.ActiveWithBankAccountIDSpecified
                 DB.AddSelectParameter("IsActive", "1")
                 ' start of OR conditional
-                DB.AddSelectGroup(GroupID:=1, LogicalOperation:=SearchParameterGroup.LogicalOperationEnum.OR_Op)
+                DB.AddSelectGroup(GroupID:=1, LogicalOperation:=SearchParameterGroup.LogicalOperationEnum.OrOperation)
                 DB.AddSelectParameter("PrimaryBankAccount", 0, SearchParameter.ParamTestEnum.GreaterThan, GroupID:=1)
                 DB.AddSelectParameter("PrimarySavingsAccount", 0, SearchParameter.ParamTestEnum.GreaterThan, GroupID:=1)
                 DB.DBSelectQuery(ClearRecords, _ds, DBAdapter)
             Case DBFindEnum.AllNoCommunicationRestrictions
                 ' start of OR conditional
-                DB.AddSelectGroup(GroupID:=1, LogicalOperation:=SearchParameterGroup.LogicalOperationEnum.OR_Op)
+                DB.AddSelectGroup(GroupID:=1, LogicalOperation:=SearchParameterGroup.LogicalOperationEnum.OrOperation)
                 DB.AddSelectParameter("NoCommunication", "1", GroupID:=1)
                 DB.AddSelectParameter("NoVideoCommunication", "1", GroupID:=1)
                 DB.DBSelectQuery(ClearRecords, _ds, DBAdapter)
@@ -168,7 +168,7 @@ Public Class RestrictionList
                 ' AND is evaluated before OR, so the row with SpecifiedID is returned even when it
                 ' is inactive or has no priority. If Value does not parse as a number, SpecifiedID
                 ' stays 0 and the test becomes RestrictionID = 0.
-                DB.AddSelectParameter("IsActive = 1 And PriorityLvl > 0 Or RestrictionID = " & SpecifiedID, 0, SearchParameter.ParamTestEnum.User)
+                DB.AddSelectParameter("IsActive = 1 And PriorityLvl > 0 Or RestrictionID = " & SpecifiedID, 0, SearchParameter.ParamTestEnum.Passthrough)
                 DB.AddSelectParameter("PriorityLvl", OrderCriteria:=SearchParameter.OrderCriteriaEnum.Descending)
                 DB.DBSelectQuery(ClearRecords, _ds, DBAdapter)
             Case DBFindEnum.AllWithPriorityLvl
@@ -179,7 +179,7 @@ Public Class RestrictionList
                 Long.TryParse(Convert.ToString(Value), SpecifiedID)
                 ' A Value that does not parse as a number leaves SpecifiedID at 0, so only rows
                 ' with PriorityLvl above 0 come back unless a row has ID 0.
-                DB.AddSelectParameter("PriorityLvl > 0 Or RestrictionID = " & SpecifiedID, 0, SearchParameter.ParamTestEnum.User)
+                DB.AddSelectParameter("PriorityLvl > 0 Or RestrictionID = " & SpecifiedID, 0, SearchParameter.ParamTestEnum.Passthrough)
                 DB.AddSelectParameter("PriorityLvl", OrderCriteria:=SearchParameter.OrderCriteriaEnum.Descending)
                 DB.DBSelectQuery(ClearRecords, _ds, DBAdapter)
         End Select
@@ -198,7 +198,7 @@ Public Class RestrictionList
                 DB.AddSelectParameter("IsActive", "1")
                 AddAutoPostDay(DB, Value1)
                 ' start of OR conditional
-                DB.AddSelectGroup(GroupID:=1, LogicalOperation:=SearchParameterGroup.LogicalOperationEnum.OR_Op)
+                DB.AddSelectGroup(GroupID:=1, LogicalOperation:=SearchParameterGroup.LogicalOperationEnum.OrOperation)
                 ' As in the single-value overload, rows with FacilityID 0 are returned alongside
                 ' those for the facility in Value2.
                 DB.AddSelectParameter("FacilityID", Value2, GroupID:=1)

@@ -57,14 +57,14 @@ Public Class RestrictionOverrideList
 
             Select Case Type
                 Case DBFindEnum.ByRestrictionOverrideID
-                    .DBSelectQuery(True, _ds, CType(adapter, System.Data.SqlClient.SqlDataAdapter), "RestrictionOverrideID", Value, clDatabase.SearchParameter.ParamTestEnum.ptEqual)
+                    .DBSelectQuery(True, _ds, CType(adapter, System.Data.SqlClient.SqlDataAdapter), "RestrictionOverrideID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 Case DBFindEnum.All
-                    .DBSelectQuery(True, _ds, CType(adapter, System.Data.SqlClient.SqlDataAdapter), "RestrictionOverrideID", 0, clDatabase.SearchParameter.ParamTestEnum.ptGreaterThan)
+                    .DBSelectQuery(True, _ds, CType(adapter, System.Data.SqlClient.SqlDataAdapter), "RestrictionOverrideID", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThan)
                 Case DBFindEnum.ByRestrictionIDList
                     ' We want all rows where either of these IDs is among the values provided.
-                    .AddSelectGroup(0, clDatabase.SearchParameterGroup.LogicalOperationEnum.oprOr)
-                    .AddSelectParameter("OverrideRestrictionID", Value, clDatabase.SearchParameter.ParamTestEnum.ptIn, clDatabase.SearchParameter.OrderCriteriaEnum.ocNone, False, 1)
-                    .AddSelectParameter("OverriddenRestrictionID", Value, clDatabase.SearchParameter.ParamTestEnum.ptIn, clDatabase.SearchParameter.OrderCriteriaEnum.ocNone, False, 1)
+                    .AddSelectGroup(0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                    .AddSelectParameter("OverrideRestrictionID", Value, clDatabase.SearchParameter.ParamTestEnum.InList, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
+                    .AddSelectParameter("OverriddenRestrictionID", Value, clDatabase.SearchParameter.ParamTestEnum.InList, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
                     .DBSelectQuery(True, _ds, CType(adapter, System.Data.SqlClient.SqlDataAdapter))
                 Case Else
                     ' The pair search is handled only by the two-value overload and ends up here
@@ -82,8 +82,8 @@ Public Class RestrictionOverrideList
 
             Select Case Type
                 Case DBFindEnum.ByOverrideAndOverriddenRestrictionIDs
-                    .AddSelectParameter("OverrideRestrictionID", Value1, clDatabase.SearchParameter.ParamTestEnum.ptEqual, clDatabase.SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
-                    .AddSelectParameter("OverriddenRestrictionID", Value2, clDatabase.SearchParameter.ParamTestEnum.ptEqual, clDatabase.SearchParameter.OrderCriteriaEnum.ocNone, False, 0)
+                    .AddSelectParameter("OverrideRestrictionID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .AddSelectParameter("OverriddenRestrictionID", Value2, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
                 Case Else
                     Throw New Exception("Unhandled multi parameter RestrictionOverride Query")
             End Select

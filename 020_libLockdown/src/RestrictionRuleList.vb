@@ -65,8 +65,8 @@ Public Class RestrictionRuleList
         DBFind(True, Type, Value)
     End Function
     Public Function DBFind(ByVal ClearRecords As Boolean, ByVal Type As RestrictionRuleList.DBFindEnum, ByVal Value As Object)
-        Dim db As clDatabase.Database = Database
-        Dim da As IDbDataAdapter = Database.TableAdapters.RestrictionRules.DataAdapter
+        Dim db As clDatabase.Database = GlobalSettings.Database
+        Dim da As IDbDataAdapter = GlobalSettings.Database.TableAdapters.RestrictionRules.DataAdapter
         ' With ClearRecords False, results are added to the rows already held and the cursor is
         ' left unchanged, so several searches can build one list.
         If ClearRecords Then

@@ -141,7 +141,7 @@ Public Class SavedTransaction
     End Sub
 
     Protected Overrides Sub DBSave(ByRef rows() As DataRow)
-        DBSaveHandler(Database.TableAdapters.SavedTransactions.DataAdapter, rows)
+        DBSaveHandler(GlobalSettings.Database.TableAdapters.SavedTransactions.DataAdapter, rows)
     End Sub
 
     Protected _row As clDatabase.dsSavedTransactions.SavedTransactionsRow

@@ -70,8 +70,8 @@ Public Class SavedTransactionList
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Overloads Function DBFind(ByVal Type As SavedTransactionList.DBFindEnum, ByVal Value As Object) As Object
-        Dim db As clDatabase.Database = Database
-        Dim da As IDbDataAdapter = Database.TableAdapters.SavedTransactions.DataAdapter
+        Dim db As clDatabase.Database = GlobalSettings.Database
+        Dim da As IDbDataAdapter = GlobalSettings.Database.TableAdapters.SavedTransactions.DataAdapter
         ' Every search replaces the current contents and resets the cursor. Results are never
         ' merged.
         Me.Clear()
@@ -86,14 +86,14 @@ Public Class SavedTransactionList
             Case DBFindEnum.ByUserID
                 ' User is in any group which has been assigned this transaction
                 ' First find any assignments to this group
-                db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrList)
+                db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
                 db.AddSelectParameter("UserID", Value, , , , 1)
                 ' Or the saved transaction's UserID is 0, meaning it's available for all groups, not just for this user.
                 db.AddSelectParameter("UserID", 0, , , , 1)
                 ' Select all SavedTransaction rows which match the assignment criteria OR have UserID = 0
-                db.AddSelectParameter("UserID IN (SELECT GroupID FROM UserGroupAssignments where UserID = " & CLng(Value) & ")", 0, clDatabase.SearchParameter.ParamTestEnum.PassThru, , , 1)
+                db.AddSelectParameter("UserID IN (SELECT GroupID FROM UserGroupAssignments where UserID = " & CLng(Value) & ")", 0, clDatabase.SearchParameter.ParamTestEnum.Passthrough, , , 1)
                 ' Test None adds no filter. This parameter only sorts the results by Name.
-                db.AddSelectParameter("Name", 0, clDatabase.SearchParameter.ParamTestEnum.None, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
+                db.AddSelectParameter("Name", 0, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
                 db.DBSelectQuery(True, _ds, da)
 
             Case DBFindEnum.All

@@ -43,7 +43,7 @@ Public Class SelvinixPINImport
     Public Sub Import()
 
         Dim OCon As New OdbcConnection
-        OCon.ConnectionString = "Driver={Microsoft ODBC for Oracle};Server=" & UserOptions.SelvinixInterfaceServer & ";Uid=" & UserOptions.SelvinixInterfaceUser & ";Pwd=" & UserOptions.SelvinixInterfacePassword & ";"
+        OCon.ConnectionString = "Driver={Microsoft ODBC for Oracle};Server=" & GlobalSettings.UserOptions.SelvinixInterfaceServer & ";Uid=" & GlobalSettings.UserOptions.SelvinixInterfaceUser & ";Pwd=" & GlobalSettings.UserOptions.SelvinixInterfacePassword & ";"
 
         Dim cmd As New OdbcCommand
         ' Rows come oldest first, so when one IDN has several rows the newest PIN is written last

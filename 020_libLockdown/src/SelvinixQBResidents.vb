@@ -89,13 +89,13 @@ Public Class SelvinixQBResidents
                 Else
                     _PositiveAmount += Bal
                 End If
-                mod_resident.OpenEntity(Database, Bal, Transaction.AddTypeEnum.Import, "IMPORTED BALANCE", False, Now, Now, "", 0, 0, False)
+                mod_resident.OpenEntity(GlobalSettings.Database, Bal, Transaction.AddTypeEnum.Import, "IMPORTED BALANCE", False, Now, Now, "", 0, 0, False)
             Else
                 ' On an existing account a credit is booked as a cash receipt, while zero or a
                 ' debt is added to the deposit field.
                 If Bal > 0 Then
                     _DuplicatePositiveAmount += Bal
-                    mod_resident.CashReceipt(Database, Nothing, Bal, "Receipt from duplicate Quickbooks account" & l.LastName & "," & l.FirstName & " " & l.MiddleName & " " & l.ResidentID, Transaction.AddTypeEnum.Import, DateNow, DateNow, "", 0, 0, False, Nothing, "", 0, Nothing, 0)
+                    mod_resident.CashReceipt(GlobalSettings.Database, Nothing, Bal, "Receipt from duplicate Quickbooks account" & l.LastName & "," & l.FirstName & " " & l.MiddleName & " " & l.ResidentID, Transaction.AddTypeEnum.Import, DateNow, DateNow, "", 0, 0, False, Nothing, "", 0, Nothing, 0)
                 Else
                     mod_resident.SalesTaxRate += Bal '  add to the security deposit field
                     mod_resident.DBUpdate(Nothing)

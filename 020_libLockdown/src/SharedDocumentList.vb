@@ -80,23 +80,23 @@ Public Class SharedDocumentList
         _iCurrentRow = 0
         Select Case Type
             Case DBFindEnum.ByID
-                db.DBSelectQuery(True, _ds, da, "DocumentID", Value, SearchParameter.ParamTestEnum.Equals)
+                db.DBSelectQuery(True, _ds, da, "DocumentID", Value, SearchParameter.ParamTestEnum.Equal)
             Case DBFindEnum.ByUserID
-                db.DBSelectQuery(True, _ds, da, "CreatedBy", Value, SearchParameter.ParamTestEnum.Equals)
+                db.DBSelectQuery(True, _ds, da, "CreatedBy", Value, SearchParameter.ParamTestEnum.Equal)
             Case DBFindEnum.All
                 ' All is expressed as every DocumentID that is not "0".
                 db.DBSelectQuery(True, _ds, da, "DocumentID", "0", SearchParameter.ParamTestEnum.NotEqual)
             Case DBFindEnum.ByName
-                db.DBSelectQuery(True, _ds, da, "DocumentName", Value, SearchParameter.ParamTestEnum.Equals)
+                db.DBSelectQuery(True, _ds, da, "DocumentName", Value, SearchParameter.ParamTestEnum.Equal)
             Case DBFindEnum.ByExpired
                 ' Returns rows whose ExpirationDate is later than the current time.
                 db.DBSelectQuery(True, _ds, da, "ExpirationDate", Date.Now, SearchParameter.ParamTestEnum.GreaterThan)
             Case DBFindEnum.ByNameAndType
                 ' Both parameters sit in group 1, which is joined with And, so name and file type
                 ' must both match.
-                db.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.[And])
-                db.AddSelectParameter("DocumentName", Value(0), SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 1)
-                db.AddSelectParameter("FileType", Value(1), SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.AndOperation)
+                db.AddSelectParameter("DocumentName", Value(0), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("FileType", Value(1), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 1)
                 db.DBSelectQuery(True, _ds, da)
         End Select
     End Sub

@@ -36,11 +36,11 @@ Public Class StationList
 		Me._iCurrentRow = 0
 		Select Case Type
             Case DBFindEnum.ByID
-                db.DBSelectQuery(True, Me._ds, da, "StationID", Value, SearchParameter.ParamTestEnum.EqualTest)
+                db.DBSelectQuery(True, Me._ds, da, "StationID", Value, SearchParameter.ParamTestEnum.Equal)
             Case DBFindEnum.All
-                db.DBSelectQuery(True, Me._ds, da, "StationID", "0", SearchParameter.ParamTestEnum.NotEqualTest)
+                db.DBSelectQuery(True, Me._ds, da, "StationID", "0", SearchParameter.ParamTestEnum.NotEqual)
             Case DBFindEnum.ByMachineName
-                db.DBSelectQuery(True, Me._ds, da, "ComputerName", Value, SearchParameter.ParamTestEnum.EqualTest)
+                db.DBSelectQuery(True, Me._ds, da, "ComputerName", Value, SearchParameter.ParamTestEnum.Equal)
         End Select
     End Function
 

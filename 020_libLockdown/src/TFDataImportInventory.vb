@@ -18,7 +18,7 @@ Public Class TFDataImportInventory
 
             ' Share Deny None opens the Access file without locking out other users of the same
             ' file.
-            Dim TCDatabase As New Database(DataProviderType.MicrosoftAccess, "Provider=Microsoft.Jet.OLEDB.4.0;User ID=Admin;Data Source=" & sPath & ";Mode=Share Deny None;Jet OLEDB:Engine Type=4;Jet OLEDB:Database Locking Mode=0;Jet OLEDB:Global Partial Bulk Ops=2;Jet OLEDB:Global Bulk Transactions=1;Jet OLEDB:Create System Database=False;Jet OLEDB:Encrypt Database=False;Jet OLEDB:Don't Copy Locale on Compact=False;Jet OLEDB:Compact Without Replica Repair=False;Jet OLEDB:SFP=False")
+            Dim TCDatabase As New Database(DataProviderType.OLEDB, "Provider=Microsoft.Jet.OLEDB.4.0;User ID=Admin;Data Source=" & sPath & ";Mode=Share Deny None;Jet OLEDB:Engine Type=4;Jet OLEDB:Database Locking Mode=0;Jet OLEDB:Global Partial Bulk Ops=2;Jet OLEDB:Global Bulk Transactions=1;Jet OLEDB:Create System Database=False;Jet OLEDB:Encrypt Database=False;Jet OLEDB:Don't Copy Locale on Compact=False;Jet OLEDB:Compact Without Replica Repair=False;Jet OLEDB:SFP=False")
 
             ' The order matters. Products look up VendorIDMap, pricing needs ProductIDMap,
             ' FacilityIDMap and the site price lists, and initial stock needs iProdIDMap. Every

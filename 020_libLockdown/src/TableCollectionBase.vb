@@ -100,7 +100,7 @@ Public Class TableCollectionBase(Of T As TableBase)
 	''' </summary>
 	''' <param name="ds">DataSet to copy the rows from the table to.</param>
 	''' <param name="filter">SQL filter that describes the rows to copy from the table.</param>
-	Public Sub CopyInto(ByRef ds As DataSet, ByVal filter As String, Optional ByVal RowState As DataViewRowState = DataViewRowState.CurrentRows)
+	Public Sub CopyInto(ByRef ds As DataSet, Optional ByVal filter As String = "", Optional ByVal RowState As DataViewRowState = DataViewRowState.CurrentRows)
 		' ImportRow copies each row, with its values and row state, into the first table of ds,
 		' and the originals stay here. An empty filter selects every row.
 		Dim rows() As DataRow = _Basetable.Select(filter, "", RowState)
@@ -150,7 +150,7 @@ Public Class TableCollectionBase(Of T As TableBase)
 	''' be added into/removed from the collection when a filter is active.
 	''' </summary>
 	'''  <param name="filter">SQL filter that describes the rows to add into the collection.</param>
-	Public Function ActivateFilter(ByVal filter As String, ByVal sort As String, Optional ByVal RowState As DataViewRowState = DataViewRowState.CurrentRows)
+	Public Function ActivateFilter(Optional ByVal filter As String = "", Optional ByVal sort As String = "", Optional ByVal RowState As DataViewRowState = DataViewRowState.CurrentRows)
 		' The selection is a snapshot, so call RefreshFilter after changing rows. Items should not
 		' be added or removed while the filter is active.
 		_sCurrentSort = sort
@@ -509,7 +509,7 @@ Public Class TableCollectionBase(Of T As TableBase)
 		End Set
 	End Property
 
-	Public Property Item(ByVal index As Integer) As T Implements System.Collections.Generic.IList(Of T).Item
+	Default Public Property Item(ByVal index As Integer) As T Implements System.Collections.Generic.IList(Of T).Item
 		Get
 			If index > 0 Then
 				Return CType(ChildItem(index), T)

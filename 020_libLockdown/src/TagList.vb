@@ -63,27 +63,27 @@ Public Class TagList
 
 		Select Case Type
 			Case DBFindEnum.All
-				db.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+				db.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
 				' TagID > 0 serves as the match-all condition. The Name parameter, with test None,
 				' only sets ascending order.
 				db.DBSelectQuery(True, _ds, sda, "TagID", "0", SearchParameter.ParamTestEnum.GreaterThan)
 			Case DBFindEnum.AllActive
-				db.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
-				db.DBSelectQuery(True, _ds, sda, "IsActive", "1", SearchParameter.ParamTestEnum.Equals)
+				db.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+				db.DBSelectQuery(True, _ds, sda, "IsActive", "1", SearchParameter.ParamTestEnum.Equal)
 			Case DBFindEnum.ActiveInList
-				db.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
-				db.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
+				db.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+				db.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
 				db.AddSelectParameter("TagID", Value, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None, False, 0)
 				db.DBSelectQuery(True, _ds, sda)
 			Case DBFindEnum.ByName
-				db.AddSelectParameter("Name", Value, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
+				db.AddSelectParameter("Name", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
 				db.DBSelectQuery(True, _ds, sda)
 			Case DBFindEnum.InList
-				db.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+				db.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
 				db.AddSelectParameter("TagID", Value, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None, False, 0)
 				db.DBSelectQuery(True, _ds, sda)
 			Case DBFindEnum.ByTagID
-				db.DBSelectQuery(True, _ds, sda, "TagID", Value, SearchParameter.ParamTestEnum.Equals)
+				db.DBSelectQuery(True, _ds, sda, "TagID", Value, SearchParameter.ParamTestEnum.Equal)
 		End Select
 
 	End Function

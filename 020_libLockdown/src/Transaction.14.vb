@@ -106,7 +106,7 @@ Partial Public Class Transaction
                 ' Excluded entities are searched for only when the configured restriction exists.
                 ' Otherwise an empty list is handed to the export.
                 If restrictions.Count > 0 Then
-                    excludedEntities.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.EntityID, InmateEntityID, Nothing, Nothing, restrictions, clDatabase.SearchParameterGroup.LogicalOperationEnum.[And])
+                    excludedEntities.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.EntityID, InmateEntityID, Nothing, Nothing, restrictions, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
                 End If
                 entities.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, InmateEntityID, "", "")
                 pmjExport.Entities = entities

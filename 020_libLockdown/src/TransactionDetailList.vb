@@ -62,11 +62,11 @@ Public Class TransactionDetailList
     Return (New TransactionDetail(_ds))
   End Function
 
-  Public Function DBFind(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, ByVal Value) As Object
+  Public Function DBFind(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, ByVal Value As Object) As Object
     DBFind(ClearRecords, Type, Value, Nothing)
   End Function
 
-  Public Function DBFind(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, ByVal Value, ByVal Value2) As Object
+  Public Function DBFind(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, ByVal Value As Object, ByVal Value2 As Object) As Object
     Dim db As Database = Globals.GlobalSettings.Database
     Dim da As IDbDataAdapter = Globals.GlobalSettings.Database.TableAdapters.TransactionDetails.DataAdapter
 
@@ -79,7 +79,7 @@ Public Class TransactionDetailList
       Case DBFindEnum.ByID
         db.DBSelectQuery(ClearRecords, _ds, da, "TransactionDetailID", Value)
       Case DBFindEnum.All
-        db.DBSelectQuery(ClearRecords, _ds, da, "TransactionDetailID", "0", SearchParameter.ParamTestEnum.AnyValue)
+        db.DBSelectQuery(ClearRecords, _ds, da, "TransactionDetailID", "0", SearchParameter.ParamTestEnum.NoTest)
       Case DBFindEnum.ByTransactionID
         db.DBSelectQuery(ClearRecords, _ds, da, "TransactionID", Value)
       Case DBFindEnum.DetailsForPaidUnsweptBonds
@@ -87,7 +87,7 @@ Public Class TransactionDetailList
         ' The text is passed as criteria rather than a column name, so the 0 value is not
         ' compared.
         db.AddSelectParameter(" TransactionID IN (SELECT TransactionID FROM Transactions WHERE IsCleared = 1 " & _
-                              "AND IsVoided = 0 AND TransactionType = " & 19300 & ")", 0, SearchParameter.ParamTestEnum.CriteriaOnly)
+                              "AND IsVoided = 0 AND TransactionType = " & 19300 & ")", 0, SearchParameter.ParamTestEnum.Passthrough)
         db.DBSelectQuery(ClearRecords, _ds, da)
 
       Case DBFindEnum.ByDisburseTransactionID
@@ -180,7 +180,7 @@ Public Class TransactionDetailList
           sInList.Append(")")
 
           ' Add the select parameter that performs the query
-          db.AddSelectParameter(sInList.ToString, 0, SearchParameter.ParamTestEnum.CriteriaOnly)
+          db.AddSelectParameter(sInList.ToString, 0, SearchParameter.ParamTestEnum.Passthrough)
           ' The first batch clears the list and later batches append. iIndex = 2000 is true only
           ' on the first full batch. For example, 4500 transactions run as 2000 (clears), 2000 and
           ' 500 (both append).
@@ -206,7 +206,7 @@ Public Class TransactionDetailList
         sInList.Append(")")
 
         ' Add the select parameter that performs the query
-        db.AddSelectParameter(sInList.ToString, 0, SearchParameter.ParamTestEnum.CriteriaOnly)
+        db.AddSelectParameter(sInList.ToString, 0, SearchParameter.ParamTestEnum.Passthrough)
         ' This remainder batch clears only when no full batch ran first, for example 1500
         ' transactions in a single query.
         db.DBSelectQuery(iIndex < 2000, _ds, da)
@@ -255,7 +255,7 @@ Public Class TransactionDetailList
     Return s
   End Function
 
-  Public Function Find(ByVal Type As FindEnum, ByVal Value) As TransactionDetail
+  Public Function Find(ByVal Type As FindEnum, ByVal Value As Object) As TransactionDetail
     Dim rows() As dsTransactionDetails.TransactionDetailsRow
 
     Select Case Type

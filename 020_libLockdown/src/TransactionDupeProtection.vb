@@ -327,22 +327,22 @@ Public Class TransactionDupeProtectionList
 
     Select Case DBFindType
       Case DbFindEnum.ByTransDupeProtectionID
-        db.AddSelectParameter("TransactionDupeProtectionID", Value, SearchParameter.ParamTestEnum.IsEqual, SearchParameter.OrderCriteriaEnum.None, False, 0)
+        db.AddSelectParameter("TransactionDupeProtectionID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
 
       Case DbFindEnum.ByAllPendingProtections
         ' Group 1 ANDs the two tests, so finished and errored records are left out. Created,
         ' BeginTransaction and any other value are kept. Value is ignored here.
-        db.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.[And])
-        db.AddSelectParameter("StepStatus", TransactionDupeProtection.StepStatuEnum.ErrorTransaction, SearchParameter.ParamTestEnum.IsNotEqual, SearchParameter.OrderCriteriaEnum.None, False, 1)
-        db.AddSelectParameter("StepStatus", TransactionDupeProtection.StepStatuEnum.FinishTransaction, SearchParameter.ParamTestEnum.IsNotEqual, SearchParameter.OrderCriteriaEnum.None, False, 1)
+        db.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.AndOperation)
+        db.AddSelectParameter("StepStatus", TransactionDupeProtection.StepStatuEnum.ErrorTransaction, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, 1)
+        db.AddSelectParameter("StepStatus", TransactionDupeProtection.StepStatuEnum.FinishTransaction, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, 1)
 
       Case DbFindEnum.OpenTransOlderThan
         ' The date test is in group 0 and the pending tests are in group 1. The result is open
         ' records whose last save came before Value.
-        db.AddSelectParameter("LastUpdated", Value, SearchParameter.ParamTestEnum.IsLessThen, SearchParameter.OrderCriteriaEnum.None, False, 0)
-        db.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.[And])
-        db.AddSelectParameter("StepStatus", TransactionDupeProtection.StepStatuEnum.ErrorTransaction, SearchParameter.ParamTestEnum.IsNotEqual, SearchParameter.OrderCriteriaEnum.None, False, 1)
-        db.AddSelectParameter("StepStatus", TransactionDupeProtection.StepStatuEnum.FinishTransaction, SearchParameter.ParamTestEnum.IsNotEqual, SearchParameter.OrderCriteriaEnum.None, False, 1)
+        db.AddSelectParameter("LastUpdated", Value, SearchParameter.ParamTestEnum.LessThan, SearchParameter.OrderCriteriaEnum.None, False, 0)
+        db.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.AndOperation)
+        db.AddSelectParameter("StepStatus", TransactionDupeProtection.StepStatuEnum.ErrorTransaction, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, 1)
+        db.AddSelectParameter("StepStatus", TransactionDupeProtection.StepStatuEnum.FinishTransaction, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, 1)
 
       Case Else
         Throw New NotImplementedException(DBFindType.ToString)
@@ -375,11 +375,11 @@ Public Class TransactionDupeProtectionList
       ' All five fields must match exactly. A 0 passed for an unused entity matches only rows
       ' that also store 0.
       Case DBFindMultiEnum.DupeProtectionForInmateAndTransactionType
-        db.AddSelectParameter("EntityID", Value1, SearchParameter.ParamTestEnum.IsEqual, SearchParameter.OrderCriteriaEnum.None, False, 0)
-        db.AddSelectParameter("SecEntityID", Value2, SearchParameter.ParamTestEnum.IsEqual, SearchParameter.OrderCriteriaEnum.None, False, 0)
-        db.AddSelectParameter("ThirdEntityID", Value3, SearchParameter.ParamTestEnum.IsEqual, SearchParameter.OrderCriteriaEnum.None, False, 0)
-        db.AddSelectParameter("TransType", Value4, SearchParameter.ParamTestEnum.IsEqual, SearchParameter.OrderCriteriaEnum.None, False, 0)
-        db.AddSelectParameter("TransSubType", Value5, SearchParameter.ParamTestEnum.IsEqual, SearchParameter.OrderCriteriaEnum.None, False, 0)
+        db.AddSelectParameter("EntityID", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+        db.AddSelectParameter("SecEntityID", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+        db.AddSelectParameter("ThirdEntityID", Value3, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+        db.AddSelectParameter("TransType", Value4, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+        db.AddSelectParameter("TransSubType", Value5, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
 
       Case Else
         Throw New NotImplementedException(DBFindType.ToString)
@@ -450,7 +450,7 @@ Public Class TransactionDupeProtectionList
 
 #Region " ICollection Implementation "
 
-  Protected Default Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
+  Protected Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
     Get
       Return Item(index)
     End Get

@@ -23,16 +23,16 @@ Partial Public Class TransactionList
 
             'Dates inverted on purpose.
 
-            .AddSelectParameter("DatePosted", EndDate, SearchParameter.ParamTestEnum.TestDateLessThanOrEqualTo, SearchParameter.OrderCriteriaEnum.OrderDontOrder)
-            .AddSelectParameter("DatePosted", StartDate, SearchParameter.ParamTestEnum.TestDateMoreThanOrEqualTo, SearchParameter.OrderCriteriaEnum.OrderDontOrder)
+            .AddSelectParameter("DatePosted", EndDate, SearchParameter.ParamTestEnum.LessThanOrEqual, SearchParameter.OrderCriteriaEnum.None)
+            .AddSelectParameter("DatePosted", StartDate, SearchParameter.ParamTestEnum.GreaterThanOrEqual, SearchParameter.OrderCriteriaEnum.None)
 
             .AddJoinParameter("Transactions.TransactionID", "TransactionDetails.TransactionID")
 
-            .AddSelectParameter("TransactionType", TransactionType.CustomerInvoice, SearchParameter.ParamTestEnum.TestEqualTo, SearchParameter.OrderCriteriaEnum.OrderDontOrder)
-            .AddSelectParameter("IsVoided", 0, SearchParameter.ParamTestEnum.TestEqualTo, SearchParameter.OrderCriteriaEnum.OrderDontOrder)
-            .AddSelectParameter("IsPosted", 1, SearchParameter.ParamTestEnum.TestEqualTo, SearchParameter.OrderCriteriaEnum.OrderDontOrder)
+            .AddSelectParameter("TransactionType", TransactionType.CustomerInvoice, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
+            .AddSelectParameter("IsVoided", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
+            .AddSelectParameter("IsPosted", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
             ' CustomerIDs is passed as one preformatted string, not a collection of IDs.
-            .AddSelectParameter("PrimaryEntityID", CustomerIDs, SearchParameter.ParamTestEnum.TestInList, SearchParameter.OrderCriteriaEnum.OrderDontOrder)
+            .AddSelectParameter("PrimaryEntityID", CustomerIDs, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None)
 
             ' No Top is passed, so every matching invoice is loaded.
             .DBSelectQuery(ClearRecords, _ds, CType(adapter, SqlDataAdapter))
@@ -62,9 +62,9 @@ Partial Public Class TransactionList
                 ' Turning this off keeps the ID limit but leaves row order to the DatePosted
                 ' ordering added by each case.
                 If OrderByTransID Then
-                    .AddSelectParameter("TransactionID", TopTransactionID, SearchParameter.ParamTestEnum.TestLessThanOrEqualTo, SearchParameter.OrderCriteriaEnum.OrderDirectionDescending)
+                    .AddSelectParameter("TransactionID", TopTransactionID, SearchParameter.ParamTestEnum.LessThanOrEqual, SearchParameter.OrderCriteriaEnum.Descending)
                 Else
-                    .AddSelectParameter("TransactionID", TopTransactionID, SearchParameter.ParamTestEnum.TestLessThanOrEqualTo, SearchParameter.OrderCriteriaEnum.OrderDontOrder)
+                    .AddSelectParameter("TransactionID", TopTransactionID, SearchParameter.ParamTestEnum.LessThanOrEqual, SearchParameter.OrderCriteriaEnum.None)
                 End If
 
             End If
@@ -73,17 +73,17 @@ Partial Public Class TransactionList
                 Case TransactionList.DBFindEnum.PhoneTransactionList
                     ' Only parameters tagged with group 1 are ORed together. The entity may
                     ' sit in either the primary or the secondary field.
-                    .AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.LogicalOperationOr)
-                    .AddSelectParameter("PrimaryEntityID", Value1, SearchParameter.ParamTestEnum.TestEqualTo, SearchParameter.OrderCriteriaEnum.OrderDontOrder, False, 1)
-                    .AddSelectParameter("SecEntityID", Value1, SearchParameter.ParamTestEnum.TestEqualTo, SearchParameter.OrderCriteriaEnum.OrderDontOrder, False, 1)
+                    .AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                    .AddSelectParameter("PrimaryEntityID", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 1)
+                    .AddSelectParameter("SecEntityID", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 1)
                     ' These type exclusions sit outside group 1, so they apply to every row.
-                    .AddSelectParameter("TransactionType", TransactionType.OpenEntity, SearchParameter.ParamTestEnum.TestNotEqualTo, SearchParameter.OrderCriteriaEnum.OrderDontOrder)
-                    .AddSelectParameter("TransactionType", TransactionType.OpenChildAccount, SearchParameter.ParamTestEnum.TestNotEqualTo, SearchParameter.OrderCriteriaEnum.OrderDontOrder)
-                    .AddSelectParameter("TransactionType", TransactionType.CloseEntity, SearchParameter.ParamTestEnum.TestNotEqualTo, SearchParameter.OrderCriteriaEnum.OrderDontOrder)
-                    .AddSelectParameter("TransactionType", TransactionType.ResidentRelease, SearchParameter.ParamTestEnum.TestNotEqualTo, SearchParameter.OrderCriteriaEnum.OrderDontOrder)
+                    .AddSelectParameter("TransactionType", TransactionType.OpenEntity, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None)
+                    .AddSelectParameter("TransactionType", TransactionType.OpenChildAccount, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None)
+                    .AddSelectParameter("TransactionType", TransactionType.CloseEntity, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None)
+                    .AddSelectParameter("TransactionType", TransactionType.ResidentRelease, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None)
                     ' TestDontCare adds no filter here. It only orders by DatePosted, newest
                     ' first.
-                    .AddSelectParameter("DatePosted", 0, SearchParameter.ParamTestEnum.TestDontCare, SearchParameter.OrderCriteriaEnum.OrderDirectionDescending)
+                    .AddSelectParameter("DatePosted", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Descending)
 
                     .DBSelectQuery(ClearRecords, _ds, CType(adapter, SqlDataAdapter), Top)
 
@@ -116,14 +116,14 @@ Partial Public Class TransactionList
                     'another field might be determined by a type, ie CustomerReference holds the "company/customer" who we are providing service for.
                     'By putting a person id in both sides of this Or link, we catch all transactions related to that person or finance account
 
-                    .AddSelectParameter("TransactionID", Value1, SearchParameter.ParamTestEnum.TestLessThan, SearchParameter.OrderCriteriaEnum.OrderDontOrder)
-                    .AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.LogicalOperationOr)
-                    .AddSelectParameter("PrimaryEntityID", Value2, SearchParameter.ParamTestEnum.TestEqualTo, SearchParameter.OrderCriteriaEnum.OrderDontOrder, False, 1)
-                    .AddSelectParameter("SecEntityID", Value2, SearchParameter.ParamTestEnum.TestEqualTo, SearchParameter.OrderCriteriaEnum.OrderDontOrder, False, 1)
-                    .AddSelectParameter("TransactionType", sb.ToString(), SearchParameter.ParamTestEnum.TestInList, SearchParameter.OrderCriteriaEnum.OrderDontOrder)
+                    .AddSelectParameter("TransactionID", Value1, SearchParameter.ParamTestEnum.LessThan, SearchParameter.OrderCriteriaEnum.None)
+                    .AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                    .AddSelectParameter("PrimaryEntityID", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 1)
+                    .AddSelectParameter("SecEntityID", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 1)
+                    .AddSelectParameter("TransactionType", sb.ToString(), SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None)
                     ' Ascending date order is the reverse of the before-case, so with Top the
                     ' oldest matching rows are kept.
-                    .AddSelectParameter("DatePosted", 0, SearchParameter.ParamTestEnum.TestDontCare, SearchParameter.OrderCriteriaEnum.OrderDirectionAscending)
+                    .AddSelectParameter("DatePosted", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
 
                     .DBSelectQuery(ClearRecords, _ds, CType(adapter, SqlDataAdapter), Top)
 
@@ -143,14 +143,14 @@ Partial Public Class TransactionList
 
                     ' This uses less-than-or-equal, so the given transaction itself can be
                     ' returned. The after-case above uses strict less-than and leaves it out.
-                    .AddSelectParameter("TransactionID", Value1, SearchParameter.ParamTestEnum.TestLessThanOrEqualTo, SearchParameter.OrderCriteriaEnum.OrderDontOrder)
-                    .AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.LogicalOperationOr)
-                    .AddSelectParameter("PrimaryEntityID", Value2, SearchParameter.ParamTestEnum.TestEqualTo, SearchParameter.OrderCriteriaEnum.OrderDontOrder, False, 1)
-                    .AddSelectParameter("SecEntityID", Value2, SearchParameter.ParamTestEnum.TestEqualTo, SearchParameter.OrderCriteriaEnum.OrderDontOrder, False, 1)
-                    .AddSelectParameter("TransactionType", sb.ToString(), SearchParameter.ParamTestEnum.TestInList, SearchParameter.OrderCriteriaEnum.OrderDontOrder)
+                    .AddSelectParameter("TransactionID", Value1, SearchParameter.ParamTestEnum.LessThanOrEqual, SearchParameter.OrderCriteriaEnum.None)
+                    .AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                    .AddSelectParameter("PrimaryEntityID", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 1)
+                    .AddSelectParameter("SecEntityID", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 1)
+                    .AddSelectParameter("TransactionType", sb.ToString(), SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None)
                     ' Descending date order with Top puts the newest status changes at or
                     ' before Value1 first.
-                    .AddSelectParameter("DatePosted", 0, SearchParameter.ParamTestEnum.TestDontCare, SearchParameter.OrderCriteriaEnum.OrderDirectionDescending)
+                    .AddSelectParameter("DatePosted", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Descending)
 
                     .DBSelectQuery(ClearRecords, _ds, CType(adapter, SqlDataAdapter), Top)
 

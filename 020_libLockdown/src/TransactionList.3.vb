@@ -24,26 +24,26 @@ Partial Public Class TransactionList
         With GlobalSettings.Database
             ' A UserID of zero or less adds no user filter.
             If UserID > 0 Then
-                .AddSelectParameter("UserID", UserID, ParamTestEnum.EqualTo, OrderCriteriaEnum.None, False, 0)
+                .AddSelectParameter("UserID", UserID, ParamTestEnum.Equal, OrderCriteriaEnum.None, False, 0)
             End If
             ' A missing or empty account list adds no account filter.
             If BankAccountList IsNot Nothing AndAlso BankAccountList.Count > 0 Then
-                .AddSelectParameter("BankAccountID", BankAccountList.MakeBankAccountListString, ParamTestEnum.IsInList, OrderCriteriaEnum.None, False, 0)
+                .AddSelectParameter("BankAccountID", BankAccountList.MakeBankAccountListString, ParamTestEnum.InList, OrderCriteriaEnum.None, False, 0)
             End If
             ' A negative TagID means no tag filter. Zero is still applied as a tag.
             If Not TagID < 0 Then
-                .AddSelectParameter("Tag", TagID, ParamTestEnum.EqualTo, OrderCriteriaEnum.None, False, 0)
+                .AddSelectParameter("Tag", TagID, ParamTestEnum.Equal, OrderCriteriaEnum.None, False, 0)
             End If
 
             ' The date column filtered depends on the search type. Cleared searches use
             ' DateCleared, void-date searches use DateVoided, and the no-gap search uses
             ' DateWritten. Every other type uses DatePosted. Both bounds are inclusive.
             If type = DBFindEnum.BondsPaid Or type = DBFindEnum.IsBankClearedNotCleared Or type = DBFindEnum.IsBankClearedNotClearedByBankAccountID Then
-                .AddSelectParameter("DateCleared", EndDate, ParamTestEnum.IsLessThanOrEqualToDateTime, OrderCriteriaEnum.None, False, 0)
-                .AddSelectParameter("DateCleared", StartDate, ParamTestEnum.IsGreaterThanOrEqualToDateTime, OrderCriteriaEnum.None, False, 0)
+                .AddSelectParameter("DateCleared", EndDate, ParamTestEnum.LessThanOrEqual, OrderCriteriaEnum.None, False, 0)
+                .AddSelectParameter("DateCleared", StartDate, ParamTestEnum.GreaterThanOrEqual, OrderCriteriaEnum.None, False, 0)
             ElseIf type = DBFindEnum.VoidedChecksByVoidDate Then
-                .AddSelectParameter("DateVoided", EndDate, ParamTestEnum.IsLessThanOrEqualToDateTime, OrderCriteriaEnum.None, False, 0)
-                .AddSelectParameter("DateVoided", StartDate, ParamTestEnum.IsGreaterThanOrEqualToDateTime, OrderCriteriaEnum.None, False, 0)
+                .AddSelectParameter("DateVoided", EndDate, ParamTestEnum.LessThanOrEqual, OrderCriteriaEnum.None, False, 0)
+                .AddSelectParameter("DateVoided", StartDate, ParamTestEnum.GreaterThanOrEqual, OrderCriteriaEnum.None, False, 0)
                 ' The type is switched to VoidedChecks only after the DateVoided bounds are added,
                 ' so the search below runs as a plain voided-cheque search limited by those
                 ' bounds.
@@ -52,12 +52,12 @@ Partial Public Class TransactionList
                 ' This limits results to the TransactionID span from the lowest ID written on or
                 ' after StartDate to the highest ID written on or before EndDate. Every ID in
                 ' between is kept, even if its own DateWritten falls outside the range.
-                .AddSelectParameter(" TransactionID >= (SELECT MIN(TransactionID) FROM Transactions where DateWritten >= '" & StartDate & "') AND TransactionID <= (SELECT MAX(TransactionID) FROM Transactions where DateWritten <= '" & EndDate & "') ", "", ParamTestEnum.MSSQLQuery, OrderCriteriaEnum.None, False, 0)
+                .AddSelectParameter(" TransactionID >= (SELECT MIN(TransactionID) FROM Transactions where DateWritten >= '" & StartDate & "') AND TransactionID <= (SELECT MAX(TransactionID) FROM Transactions where DateWritten <= '" & EndDate & "') ", "", ParamTestEnum.Passthrough, OrderCriteriaEnum.None, False, 0)
                 ' Sorting ascending by TransactionID keeps the run of numbers in order.
-                .AddSelectParameter("TransactionID", 0, ParamTestEnum.IsGreaterThanValue, OrderCriteriaEnum.Acsending, False, 0)
+                .AddSelectParameter("TransactionID", 0, ParamTestEnum.GreaterThan, OrderCriteriaEnum.Ascending, False, 0)
             Else
-                .AddSelectParameter("DatePosted", EndDate, ParamTestEnum.IsLessThanOrEqualToDateTime, OrderCriteriaEnum.None, False, 0)
-                .AddSelectParameter("DatePosted", StartDate, ParamTestEnum.IsGreaterThanOrEqualToDateTime, OrderCriteriaEnum.None, False, 0)
+                .AddSelectParameter("DatePosted", EndDate, ParamTestEnum.LessThanOrEqual, OrderCriteriaEnum.None, False, 0)
+                .AddSelectParameter("DatePosted", StartDate, ParamTestEnum.GreaterThanOrEqual, OrderCriteriaEnum.None, False, 0)
             End If
 
 
@@ -74,10 +74,10 @@ Partial Public Class TransactionList
     Public Overloads Function DBFind(ByVal type As DBFindEnum, ByVal Value As Object, ByVal UserID As Long, ByVal StartDate As Date)
         With GlobalSettings.Database
             If UserID > 0 Then
-                .AddSelectParameter("UserID", UserID, ParamTestEnum.EqualTo, OrderCriteriaEnum.None, False, 0)
+                .AddSelectParameter("UserID", UserID, ParamTestEnum.Equal, OrderCriteriaEnum.None, False, 0)
             End If
             ' Only a lower bound on DateWritten is applied here.
-            .AddSelectParameter("DateWritten", StartDate, ParamTestEnum.IsGreaterThanOrEqualTo, OrderCriteriaEnum.None, False, 0)
+            .AddSelectParameter("DateWritten", StartDate, ParamTestEnum.GreaterThanOrEqual, OrderCriteriaEnum.None, False, 0)
         End With
         DBFind(True, type, Value)
     End Function
@@ -85,10 +85,17 @@ Partial Public Class TransactionList
 
     Public Overloads Function DBFind(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, ByVal Value1 As Object, ByVal Value2 As Object, ByVal Value3 As Object, ByVal StartDate As Date, ByVal EndDate As Date)
         With GlobalSettings.Database
-            .AddSelectParameter("DatePosted", EndDate, ParamTestEnum.IsLessThanOrEqualToDateTime, OrderCriteriaEnum.None, False, 0)
-            .AddSelectParameter("DatePosted", StartDate, ParamTestEnum.IsGreaterThanOrEqualToDateTime, OrderCriteriaEnum.None, False, 0)
+            .AddSelectParameter("DatePosted", EndDate, ParamTestEnum.LessThanOrEqual, OrderCriteriaEnum.None, False, 0)
+            .AddSelectParameter("DatePosted", StartDate, ParamTestEnum.GreaterThanOrEqual, OrderCriteriaEnum.None, False, 0)
             DBFind(ClearRecords, Type, Value1, Value2, Value3)
         End With
+    End Function
+
+    ''' <summary>
+    ''' The one-value search that most callers use.
+    ''' </summary>
+    Public Overloads Function DBFind(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, Optional ByVal Value As Object = Nothing)
+        Return DBFindV2(ClearRecords, Type, Value, Nothing, Nothing, Nothing)
     End Function
 
     Public Overloads Function DBFind(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, ByVal Value1 As Object, ByVal Value2 As Object, ByVal Value3 As Object)

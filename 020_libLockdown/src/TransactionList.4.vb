@@ -33,8 +33,8 @@ Partial Public Class TransactionList
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.ResidentRelease)
                     ' The posted-date window is inclusive at both ends: Value1 is the start and
                     ' Value2 is the end.
-                    .AddSelectParameter("DatePosted", Value1, ParamTestEnum.GreaterThanOrEquals)
-                    .AddSelectParameter("DatePosted", Value2, ParamTestEnum.LessThanOrEquals)
+                    .AddSelectParameter("DatePosted", Value1, ParamTestEnum.GreaterThanOrEqual)
+                    .AddSelectParameter("DatePosted", Value2, ParamTestEnum.LessThanOrEqual)
                     .DBSelectQuery(ClearRecords, _ds, Adapter)
 
                 Case DBFindEnum.ResidentReceipts
@@ -52,11 +52,11 @@ Partial Public Class TransactionList
                     ' and the subquery stay outside the group.
                     .AddSelectGroup(1)
                     .AddSelectParameter("TransactionDetails.DebtNumber", 0, ParamTestEnum.GreaterThan, , , 1)
-                    .AddSelectParameter("TransactionDetails.DebtNumber", 0, ParamTestEnum.DoesNotEqual, , , 1)
+                    .AddSelectParameter("TransactionDetails.DebtNumber", 0, ParamTestEnum.NotEqual, , , 1)
                     ' Only bills whose ID appears as OrigTransactionID on some transaction with an
                     ' unexported detail row are kept. Custom parameters carry the whole condition
                     ' in the name, so the value argument is only a placeholder.
-                    .AddSelectParameter(" (Transactions.TransactionID IN (SELECT OrigTransactionID FROM Transactions, TransactionDetails where Transactions.TransactionID = TransactionDetails.TransactionID and IsExported=0))", "", ParamTestEnum.Custom)
+                    .AddSelectParameter(" (Transactions.TransactionID IN (SELECT OrigTransactionID FROM Transactions, TransactionDetails where Transactions.TransactionID = TransactionDetails.TransactionID and IsExported=0))", "", ParamTestEnum.Passthrough)
                     .DBSelectQuery(ClearRecords, _ds, Adapter)
 
 
@@ -66,7 +66,7 @@ Partial Public Class TransactionList
                     ' nonzero debt number.
                     .AddJoinParameter("Transactions.TransactionID", "TransactionDetails.transactionid")
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.ResidentDebtTransfer)
-                    .AddSelectParameter("TransactionDetails.debtnumber", 0, ParamTestEnum.DoesNotEqual)
+                    .AddSelectParameter("TransactionDetails.debtnumber", 0, ParamTestEnum.NotEqual)
                     .AddSelectParameter("IsCleared", 0)
                     .AddSelectParameter("IsVoided", 0)
                     .DBSelectQuery(ClearRecords, _ds, Adapter)
@@ -97,20 +97,20 @@ Partial Public Class TransactionList
 
                     ' Group 2 nests under group 1. And_ makes its members all required, which
                     ' gives one full release condition.
-                    .AddSelectGroup(2, 1, LogicalOperationEnum.And_)
+                    .AddSelectGroup(2, 1, LogicalOperationEnum.AndOperation)
                     .AddSelectParameter("IsVoided", 0, , , , 2)
                     .AddSelectParameter("TransactionType", 18000, , , , 2)
-                    .AddSelectParameter("DatePosted", Value2, ParamTestEnum.GreaterThanOrEquals, , , 2)
-                    .AddSelectParameter("DatePosted", Value3, ParamTestEnum.LessThanOrEquals, , , 2)
+                    .AddSelectParameter("DatePosted", Value2, ParamTestEnum.GreaterThanOrEqual, , , 2)
+                    .AddSelectParameter("DatePosted", Value3, ParamTestEnum.LessThanOrEqual, , , 2)
 
-                    .AddSelectGroup(3, 1, LogicalOperationEnum.And_)
+                    .AddSelectGroup(3, 1, LogicalOperationEnum.AndOperation)
 
                     ' The child rows carry no date test of their own. A child posted outside the
                     ' window still matches when its parent release falls inside it.
                     .AddSelectParameter("ParentTransactionID", 0, ParamTestEnum.GreaterThan, , , 3)
                     ' The dates are written straight into the SQL text through CStr, with single
                     ' quotes doubled so a quote inside the value stays within the string literal.
-                    .AddSelectParameter(" ParentTransactionID IN (SELECT ReleaseTransactions.TransactionID FROM Transactions ReleaseTransactions, Transactions ChildTransactions WHERE ChildTransactions.ParentTransactionID = ReleaseTransactions.TransactionID AND ReleaseTransactions.DatePosted <= '" & Replace(CStr(Value3), "'", "''") & "' AND ReleaseTransactions.DatePosted >= '" & Replace(CStr(Value2), "'", "''") & "')", 0, ParamTestEnum.Custom, , , 3)
+                    .AddSelectParameter(" ParentTransactionID IN (SELECT ReleaseTransactions.TransactionID FROM Transactions ReleaseTransactions, Transactions ChildTransactions WHERE ChildTransactions.ParentTransactionID = ReleaseTransactions.TransactionID AND ReleaseTransactions.DatePosted <= '" & Replace(CStr(Value3), "'", "''") & "' AND ReleaseTransactions.DatePosted >= '" & Replace(CStr(Value2), "'", "''") & "')", 0, ParamTestEnum.Passthrough, , , 3)
                     .DBSelectQuery(ClearRecords, _ds, Adapter)
 
 
@@ -121,16 +121,16 @@ Partial Public Class TransactionList
                     ' TransactionID DESC returns the latest posting, and on equal dates the higher
                     ' ID wins. Rows with zero Qty and voided rows never qualify.
                     Criteria = " TransactionID IN (SELECT TOP 1 TransactionID FROM Transactions WHERE ProductID = " & CLng(Value1) & " AND InventoryID = " & CLng(Value2) & " AND (TransactionType = 27600 OR TransactionType = 27350) AND Qty <> 0 and IsVoided = 0 order by DatePosted DESC, TransactionID DESC)"
-                    .AddSelectParameter(Criteria, 0, ParamTestEnum.Custom)
+                    .AddSelectParameter(Criteria, 0, ParamTestEnum.Passthrough)
                     .DBSelectQuery(ClearRecords, _ds, Adapter)
 
                     'Return all settlements to a bank account in the date range
                 Case DBFindEnum.SettlementsByBankAccounts
                     .AddJoinParameter("Transactions.TransactionID", "TransactionDetails.TransactionID")
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.Settlement)
-                    ' ParamTestEnum.ALLRecords entries set the sort order here, DatePosted
+                    ' ParamTestEnum.NoTest entries set the sort order here, DatePosted
                     ' ascending, rather than narrowing the rows.
-                    .AddSelectParameter("DatePosted", 0, ParamTestEnum.ALLRecords, OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("DatePosted", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Ascending)
                     .AddSelectParameter("IsCleared", 0)
                     .AddSelectParameter("IsVoided", 0)
 
@@ -146,7 +146,7 @@ Partial Public Class TransactionList
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.Bill)
                     .AddSelectParameter("PrimaryEntityID", Value1)
                     .AddSelectParameter("SecEntityID", Value2)
-                    .AddSelectParameter("DatePosted", 0, ParamTestEnum.ALLRecords, OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("DatePosted", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Ascending)
                     .AddSelectParameter("IsVoided", 0)
                     .DBSelectQuery(ClearRecords, _ds, Adapter)
 
@@ -159,7 +159,7 @@ Partial Public Class TransactionList
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.BillVoid, , , , 1)
                     .AddSelectParameter("PrimaryEntityID", Value1)
                     .AddSelectParameter("SecEntityID", Value2)
-                    .AddSelectParameter("DatePosted", 0, ParamTestEnum.ALLRecords, OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("DatePosted", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Ascending)
 
 
                     .DBSelectQuery(ClearRecords, _ds, Adapter)
@@ -168,7 +168,7 @@ Partial Public Class TransactionList
                 Case DBFindEnum.PrimaryInListAndSecEntityID
                     .AddSelectParameter("PrimaryEntityID", Value1, ParamTestEnum.InList)
                     .AddSelectParameter("SecEntityID", Value2)
-                    .AddSelectParameter("DateWritten", 0, ParamTestEnum.ALLRecords, OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("DateWritten", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Ascending)
                     .DBSelectQuery(ClearRecords, _ds, Adapter)
 
                 Case DBFindEnum.ActiveUnpaidBillsByPrimaryListAndSecEntity
@@ -177,9 +177,9 @@ Partial Public Class TransactionList
                     ' ID. Both date bounds are inclusive.
                     .AddSelectParameter("PrimaryEntityID", Value1, ParamTestEnum.InList)
                     .AddSelectParameter("SecEntityID", Value2)
-                    .AddSelectParameter("DatePosted", Value3, ParamTestEnum.GreaterThanOrEquals)
-                    .AddSelectParameter("DatePosted", Value4, ParamTestEnum.LessThanOrEquals)
-                    .AddSelectParameter("DatePosted", 0, ParamTestEnum.ALLRecords, OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("DatePosted", Value3, ParamTestEnum.GreaterThanOrEqual)
+                    .AddSelectParameter("DatePosted", Value4, ParamTestEnum.LessThanOrEqual)
+                    .AddSelectParameter("DatePosted", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Ascending)
                     .AddSelectParameter("IsVoided", 0)
                     .AddSelectParameter("IsCleared", 0)
                     .DBSelectQuery(ClearRecords, _ds, Adapter)
@@ -188,7 +188,7 @@ Partial Public Class TransactionList
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.Bill)
                     .AddSelectParameter("ParentTransactionID", Value1)
                     .AddSelectParameter("PrimaryEntityID", Value2)
-                    .AddSelectParameter("DatePosted", 0, ParamTestEnum.ALLRecords, OrderCriteriaEnum.Descending)
+                    .AddSelectParameter("DatePosted", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Descending)
                     .DBSelectQuery(ClearRecords, _ds, Adapter)
 
                 Case DBFindEnum.DebtTransfersByDebtNumberAndEntityID
@@ -204,7 +204,7 @@ Partial Public Class TransactionList
                     .AddSelectParameter("PrimaryEntityID", Value1)
                     ' A transaction matches if any of its detail rows has a different BookingID.
                     ' Rows for that booking therefore do not exclude it when other rows differ.
-                    .AddSelectParameter(" TransactionID IN (SELECT TransactionID FROM TransactionDetails WHERE BookingID <> '" & Replace(CStr(Value2), "'", "''") & "')", 0, ParamTestEnum.Custom)
+                    .AddSelectParameter(" TransactionID IN (SELECT TransactionID FROM TransactionDetails WHERE BookingID <> '" & Replace(CStr(Value2), "'", "''") & "')", 0, ParamTestEnum.Passthrough)
 
                     .DBSelectQuery(ClearRecords, _ds, Adapter)
 
@@ -212,7 +212,7 @@ Partial Public Class TransactionList
                 Case DBFindEnum.OpenPreviousEntityByIDAndTransID
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.OpenEntity)
                     .AddSelectParameter("PrimaryEntityID", Value1)
-                    .AddSelectParameter("DatePosted", Value2, ParamTestEnum.LessThanOrEquals, OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("DatePosted", Value2, ParamTestEnum.LessThanOrEqual, OrderCriteriaEnum.Ascending)
                     ' The trailing 1 passes a row count of one to DBSelectQuery.
                     .DBSelectQuery(ClearRecords, _ds, Adapter, 1)
 
@@ -220,13 +220,13 @@ Partial Public Class TransactionList
                 Case DBFindEnum.AllResidentOpensByEntityIDListAndDate
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.OpenEntity)
                     .AddSelectParameter("PrimaryEntityID", Value1, ParamTestEnum.InList)
-                    .AddSelectParameter("DatePosted", Value2, ParamTestEnum.LessThanOrEquals)
+                    .AddSelectParameter("DatePosted", Value2, ParamTestEnum.LessThanOrEqual)
                     .DBSelectQuery(ClearRecords, _ds, Adapter)
 
                 Case DBFindEnum.AllResidentReleasesByEntityIDListAndDate
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.CloseEntity)
                     .AddSelectParameter("PrimaryEntityID", Value1, ParamTestEnum.InList)
-                    .AddSelectParameter("DatePosted", Value2, ParamTestEnum.LessThanOrEquals)
+                    .AddSelectParameter("DatePosted", Value2, ParamTestEnum.LessThanOrEqual)
                     .DBSelectQuery(ClearRecords, _ds, Adapter)
 
                 Case DBFindEnum.CustomerInvoiceMostRecentByInvoiceID
@@ -237,7 +237,7 @@ Partial Public Class TransactionList
                     .AddSelectParameter("PrimaryEntityID", Value1)
                     .AddSelectParameter("IsPosted", 1)
                     .AddSelectParameter("IsVoided", 0)
-                    .AddSelectParameter("DatePosted", 0, ParamTestEnum.ALLRecords, OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("DatePosted", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Ascending)
                     .DBSelectQuery(ClearRecords, _ds, Adapter, 1)
 
 
@@ -281,7 +281,7 @@ Partial Public Class TransactionList
 
                 Case DBFindEnum.MoneyCountsCashDrawerInList
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.MoneyCount)
-                    .AddSelectParameter("DatePosted", 0, ParamTestEnum.ALLRecords, OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("DatePosted", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Ascending)
                     If Value1 > 0 Then
                         .AddSelectParameter("BankAccountID", Value1)
                     Else
@@ -314,7 +314,7 @@ Partial Public Class TransactionList
                     ' it cleared on or after Value3.
                     .AddSelectGroup(1)
                     .AddSelectParameter("OrigTransactionID", Value2, ParamTestEnum.InList, , , 1)
-                    .AddSelectParameter("DateCleared", Value3, ParamTestEnum.GreaterThanOrEquals, , , 1)
+                    .AddSelectParameter("DateCleared", Value3, ParamTestEnum.GreaterThanOrEqual, , , 1)
 
                     ' Value1 may appear on either side of the payment, as primary or as secondary
                     ' entity.
@@ -337,8 +337,8 @@ Partial Public Class TransactionList
 
                     .AddSelectParameter("Tag", 0, ParamTestEnum.GreaterThan)
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.BillPayment)
-                    .AddSelectParameter("DateCleared", Value2, ParamTestEnum.GreaterThanOrEquals)
-                    .AddSelectParameter("DateCleared", Value3, ParamTestEnum.LessThanOrEquals)
+                    .AddSelectParameter("DateCleared", Value2, ParamTestEnum.GreaterThanOrEqual)
+                    .AddSelectParameter("DateCleared", Value3, ParamTestEnum.LessThanOrEqual)
                     .DBSelectQuery(ClearRecords, _ds, Adapter)
 
                 Case DBFindEnum.TaggedBillsInList
@@ -346,8 +346,8 @@ Partial Public Class TransactionList
                     .AddSelectParameter("Transactions.TransactionID", Value1, ParamTestEnum.InList)
                     .AddSelectParameter("IsVoided", 0)
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.Bill)
-                    .AddSelectParameter("TransactionDetails.ScheduledPaymentDate", Value2, ParamTestEnum.GreaterThanOrEquals)
-                    .AddSelectParameter("TransactionDetails.ScheduledPaymentDate", Value3, ParamTestEnum.LessThanOrEquals)
+                    .AddSelectParameter("TransactionDetails.ScheduledPaymentDate", Value2, ParamTestEnum.GreaterThanOrEqual)
+                    .AddSelectParameter("TransactionDetails.ScheduledPaymentDate", Value3, ParamTestEnum.LessThanOrEqual)
                     .DBSelectQuery(ClearRecords, _ds, Adapter)
 
                 Case DBFindEnum.TaggedAndScheduledBills
@@ -370,10 +370,10 @@ Partial Public Class TransactionList
                     ' limited to entity Value4 on either side. This lets listed bills through
                     ' whatever their schedule date is.
                     .AddSelectGroup(1)
-                    .AddSelectGroup(2, 1, LogicalOperationEnum.And_)
+                    .AddSelectGroup(2, 1, LogicalOperationEnum.AndOperation)
 
-                    .AddSelectParameter("ScheduledPaymentDate", Value1, ParamTestEnum.GreaterThanOrEquals, , , 2)
-                    .AddSelectParameter("ScheduledPaymentDate", Value2, ParamTestEnum.LessThanOrEquals, , , 2)
+                    .AddSelectParameter("ScheduledPaymentDate", Value1, ParamTestEnum.GreaterThanOrEqual, , , 2)
+                    .AddSelectParameter("ScheduledPaymentDate", Value2, ParamTestEnum.LessThanOrEqual, , , 2)
                     .AddSelectParameter("Transactions.TransactionID", Value3, ParamTestEnum.InList, , , 1)
 
                     .AddSelectGroup(3)
@@ -403,8 +403,8 @@ Partial Public Class TransactionList
 
                 Case DBFindEnum.AllActiveHoldReleases
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.HeldFundsRelease)
-                    .AddSelectParameter("DatePosted", Value1, ParamTestEnum.GreaterThanOrEquals)
-                    .AddSelectParameter("DatePosted", Value2, ParamTestEnum.LessThanOrEquals)
+                    .AddSelectParameter("DatePosted", Value1, ParamTestEnum.GreaterThanOrEqual)
+                    .AddSelectParameter("DatePosted", Value2, ParamTestEnum.LessThanOrEqual)
                     .AddSelectParameter("IsVoided", 0)
                     .DBSelectQuery(ClearRecords, _ds, Adapter)
 
@@ -422,8 +422,8 @@ Partial Public Class TransactionList
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.Bill)
                     .AddSelectParameter("PrimaryEntityID", Value1)
                     .AddSelectParameter("SecEntityID", Value2)
-                    .AddSelectParameter("CollectPriority", 0, ParamTestEnum.ALLRecords, OrderCriteriaEnum.Ascending)
-                    .AddSelectParameter("DatePosted", 0, ParamTestEnum.ALLRecords, OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("CollectPriority", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("DatePosted", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Ascending)
                     .AddSelectParameter("IsVoided", 0)
                     .AddSelectParameter("IsCleared", 0)
                     .DBSelectQuery(ClearRecords, _ds, Adapter)
@@ -443,7 +443,7 @@ Partial Public Class TransactionList
                     ' deposit kinds in group 3. Group 4 then requires Value1 as the primary or
                     ' secondary entity.
                     .AddSelectGroup(1)
-                    .AddSelectGroup(2, 1, LogicalOperationEnum.And_)
+                    .AddSelectGroup(2, 1, LogicalOperationEnum.AndOperation)
                     ' Group 3 sits under group 2 with no operator given, so its AddType values act
                     ' as alternatives.
                     .AddSelectGroup(3, 2)
@@ -462,7 +462,7 @@ Partial Public Class TransactionList
                     .AddSelectParameter("PrimaryEntityID", Value1, , , , 4)
                     .AddSelectParameter("SecEntityID", Value1, , , , 4)
 
-                    .AddSelectParameter("DatePosted", 0, ParamTestEnum.ALLRecords, OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("DatePosted", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Ascending)
                     .DBSelectQuery(ClearRecords, _ds, Adapter)
 
 
@@ -487,8 +487,8 @@ Partial Public Class TransactionList
                     .AddJoinParameter("Transactions.TransactionID", "TransactionDetails.TransactionID")
                     .AddSelectParameter("TransactionType", Value1)
                     .AddSelectParameter("SubType", Value2)
-                    .AddSelectParameter("DatePosted", Value3, ParamTestEnum.GreaterThanOrEquals)
-                    .AddSelectParameter("DatePosted", Value4, ParamTestEnum.LessThanOrEquals)
+                    .AddSelectParameter("DatePosted", Value3, ParamTestEnum.GreaterThanOrEqual)
+                    .AddSelectParameter("DatePosted", Value4, ParamTestEnum.LessThanOrEqual)
                     .DBSelectQuery(ClearRecords, _ds, Adapter)
 
                 Case DBFindEnum.UnclearedBillsByPrimaryEntityIDAndWriteAmount
@@ -516,7 +516,7 @@ Partial Public Class TransactionList
                     ' Only transactions with no TransactionDetails row at all are selected. Value4
                     ' passes through CInt as the row count, so a value that cannot be converted
                     ' throws before the query runs.
-                    .AddSelectParameter("TransactionID NOT IN (SELECT TransactionID FROM TransactionDetails)", 0, ParamTestEnum.Custom)
+                    .AddSelectParameter("TransactionID NOT IN (SELECT TransactionID FROM TransactionDetails)", 0, ParamTestEnum.Passthrough)
 
                     .AddSelectParameter("PrimaryEntityID", Value1, ParamTestEnum.LessThan)
                     .AddSelectParameter("AddType", Value2)
@@ -525,7 +525,7 @@ Partial Public Class TransactionList
 
 
                 Case DBFindEnum.TransactionsWithoutDetailMultiFacTop
-                    .AddSelectParameter("TransactionID NOT IN (SELECT TransactionID FROM TransactionDetails)", 0, ParamTestEnum.Custom)
+                    .AddSelectParameter("TransactionID NOT IN (SELECT TransactionID FROM TransactionDetails)", 0, ParamTestEnum.Passthrough)
 
                     ' This is the same query as the single-facility version, except the primary
                     ' entity must not be in the Value1 list.
@@ -545,11 +545,11 @@ Partial Public Class TransactionList
                     .AddSelectParameter("InterfaceMappings.InterfaceType", InterfaceMapping.InterfaceTypes.VendingMachineHold)
                     .AddSelectParameter("InterfaceMappings.Mapping1ID", Value2)
 
-                    .AddSelectParameter("DateWritten", 0, ParamTestEnum.ALLRecords, OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("DateWritten", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Ascending)
                     .AddSelectParameter("IsVoided", 0)
                     ' Holds already referenced as OrigTransactionID by a non-voided transaction of
                     ' the listed type are left out.
-                    .AddSelectParameter(" TransactionID NOT IN (SELECT OrigTransactionID FROM Transactions WHERE TransactionType = " & 24300 & " AND IsVoided = 0)", 0, ParamTestEnum.Custom)
+                    .AddSelectParameter(" TransactionID NOT IN (SELECT OrigTransactionID FROM Transactions WHERE TransactionType = " & 24300 & " AND IsVoided = 0)", 0, ParamTestEnum.Passthrough)
                     ' This branch always clears the loaded rows, whatever ClearRecords says.
                     .DBSelectQuery(True, _ds, Adapter)
 
@@ -561,7 +561,7 @@ Partial Public Class TransactionList
                     .AddSelectParameter("PrimaryEntityID", Value2, , , , 1)
                     .AddSelectParameter("SecEntityID", Value2, , , , 1)
 
-                    .AddSelectParameter("DateWritten", "", ParamTestEnum.ALLRecords, OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("DateWritten", "", ParamTestEnum.NoTest, OrderCriteriaEnum.Ascending)
 
                     ' This branch always replaces existing rows, whatever ClearRecords says.
                     .DBSelectQuery(True, _ds, Adapter)
@@ -573,7 +573,7 @@ Partial Public Class TransactionList
                     ' Otherwise the timestamp must equal exactly 1/1/1900, so checks holding any
                     ' other date are excluded in both modes.
                     If Value2 = True Then
-                        .AddSelectParameter("TransactionDetails.CheckPrintedDateTime", Nothing, ParamTestEnum.IsNull)
+                        .AddSelectParameter("TransactionDetails.CheckPrintedDateTime", Nothing, ParamTestEnum.Null)
                     Else
                         .AddSelectParameter("TransactionDetails.CheckPrintedDateTime", #1/1/1900#)
                     End If
@@ -585,7 +585,7 @@ Partial Public Class TransactionList
                     If Value1 > 0 Then
                         .AddSelectParameter("BankAccountID", Value1)
                     End If
-                    .AddSelectParameter("checknumber", 0, ParamTestEnum.ALLRecords, OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("checknumber", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Ascending)
                     ' Value4 is used as the row count only when it is boxed as an Integer. For
                     ' example, 50 limits the query to 50 rows, but 50L or "50" loads every row.
                     ' The TypeOf test comes first, so Nothing never reaches the comparison.
@@ -598,9 +598,9 @@ Partial Public Class TransactionList
                 Case DBFindEnum.AllChecksWithNullPrintDate
                     ' Checks that have no detail row at all are selected, so they carry no print
                     ' timestamp anywhere.
-                    .AddSelectParameter("TransactionID NOT IN (SELECT TransactionID FROM TransactionDetails)", 0, ParamTestEnum.Custom)
+                    .AddSelectParameter("TransactionID NOT IN (SELECT TransactionID FROM TransactionDetails)", 0, ParamTestEnum.Passthrough)
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.Check)
-                    .AddSelectParameter("checknumber", 0, ParamTestEnum.ALLRecords, OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("checknumber", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Ascending)
                     If TypeOf Value4 Is Integer AndAlso Value4 IsNot Nothing AndAlso Value4 > 0 Then
                         .DBSelectQuery(ClearRecords, _ds, Adapter, CInt(Value4))
                     Else
@@ -627,7 +627,7 @@ Partial Public Class TransactionList
 
                 Case DBFindEnum.ForfeituresCollectedSinceLastDisbursement
                     ' Only payments with at least one detail row linked to a forfeiture qualify.
-                    .AddSelectParameter("TransactionID in (SELECT TransactionID from TransactionDetails WHERE ForfeitureID > 0)", 0, ParamTestEnum.Custom)
+                    .AddSelectParameter("TransactionID in (SELECT TransactionID from TransactionDetails WHERE ForfeitureID > 0)", 0, ParamTestEnum.Passthrough)
                     .AddSelectParameter("SecEntityID", Value1)
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.BillPayment)
                     ' A payment written exactly at Value2 is not counted, so Value2 can be the
@@ -647,22 +647,22 @@ Partial Public Class TransactionList
                     .AddSelectParameter("TransactionType", Value2)
                     .AddSelectParameter("BankAccountID", Value3, ParamTestEnum.InList)
                     ' The sort is by transaction ID, highest first.
-                    .AddSelectParameter("Transactions.TransactionID", 0, ParamTestEnum.ALLRecords, OrderCriteriaEnum.Descending)
+                    .AddSelectParameter("Transactions.TransactionID", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Descending)
                     .DBSelectQuery(ClearRecords, _ds, Adapter)
 
                 Case DBFindEnum.BillsByBillTypeAndEntityID
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.Bill)
                     .AddSelectParameter("AddType", Value1)
                     .AddSelectParameter("PrimaryEntityID", Value2)
-                    .AddSelectParameter("DatePosted", Value3, ParamTestEnum.GreaterThanOrEquals)
-                    .AddSelectParameter("DatePosted", Value4, ParamTestEnum.LessThanOrEquals)
+                    .AddSelectParameter("DatePosted", Value3, ParamTestEnum.GreaterThanOrEqual)
+                    .AddSelectParameter("DatePosted", Value4, ParamTestEnum.LessThanOrEqual)
                     .DBSelectQuery(ClearRecords, _ds, Adapter)
                 Case DBFindEnum.BillsByBillTypeAndSecEntityID
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.Bill)
                     .AddSelectParameter("AddType", Value1)
                     .AddSelectParameter("SecEntityID", Value2)
-                    .AddSelectParameter("DatePosted", Value3, ParamTestEnum.GreaterThanOrEquals)
-                    .AddSelectParameter("DatePosted", Value4, ParamTestEnum.LessThanOrEquals)
+                    .AddSelectParameter("DatePosted", Value3, ParamTestEnum.GreaterThanOrEqual)
+                    .AddSelectParameter("DatePosted", Value4, ParamTestEnum.LessThanOrEqual)
                     .DBSelectQuery(ClearRecords, _ds, Adapter)
                 ' If ClearRecords was True, the collection has already been emptied by the time
                 ' this throws.

@@ -34,7 +34,7 @@ Partial Public Class TransactionList
     ''' </summary>
     Public Function GetDatasetDateCommentAmount() As DataSet
         Dim dsReturn As DataSet = New DataSet
-        Dim trans As dsTransactions.TransactionsRow
+        Dim trans As clDatabase.dsTransactions.TransactionsRow
 
         dsReturn.Tables.Add("Transactions")
         dsReturn.Tables("Transactions").Columns.Add("DateWritten")
@@ -494,7 +494,7 @@ Partial Public Class TransactionList
     ''' text, so it must be a number the filter syntax accepts.
     ''' </summary>
     Public Function FindByFindType(ByVal FindType As FindTypeEnum, ByVal Value As Object) As Transaction
-        Dim rows As dsTransactions.TransactionsRow()
+        Dim rows As clDatabase.dsTransactions.TransactionsRow()
 
         Select Case (FindType)
             Case TransactionList.FindTypeEnum.TransactionID

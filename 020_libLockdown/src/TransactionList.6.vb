@@ -226,7 +226,7 @@ Partial Public Class TransactionList
             DB.AddSelectParameter(" CashDrawerID IN " & _
                                 "(SELECT CashDrawerID FROM CashDrawers where AllowedUserID = 0 OR AllowedUserID = " & _
                                 GlobalSettings.CurrentUser.UserID & " OR AllowedUserID IN " & _
-                                "(SELECT GroupID FROM UserGroupAssignments WHERE UserID = " & GlobalSettings.CurrentUser.UserID.ToString & ")) ", 0, clDatabase.SearchParameter.ParamTestEnum.SubSelect, 0, False, 0)
+                                "(SELECT GroupID FROM UserGroupAssignments WHERE UserID = " & GlobalSettings.CurrentUser.UserID.ToString & ")) ", 0, clDatabase.SearchParameter.ParamTestEnum.Passthrough, 0, False, 0)
         End If
     End Sub
 
@@ -239,7 +239,7 @@ Partial Public Class TransactionList
                                 "(SELECT EntityID FROM Entities WHERE EntityGroup = " & FinancialEntity.EntityGroupEnum.Inventory & _
                                 " AND (AllowedUserID = 0 OR AllowedUserID = " & GlobalSettings.CurrentUser.UserID & " OR AllowedUserID IN " & _
                                 "(SELECT GroupID FROM UserGroupAssignments WHERE UserID = " & GlobalSettings.CurrentUser.UserID.ToString & ")) )" & _
-                                ")", 0, clDatabase.SearchParameter.ParamTestEnum.SubSelect, 0, False, 0)
+                                ")", 0, clDatabase.SearchParameter.ParamTestEnum.Passthrough, 0, False, 0)
         End If
     End Sub
 

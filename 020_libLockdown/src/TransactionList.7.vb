@@ -161,8 +161,8 @@ Partial Public Class TransactionList
                         Case BillPaymentsFindEnum.BillPayments
                             ' The whole IN list is passed as the field text with a placeholder
                             ' value of 0, so the IDs sit in the field, not in the value.
-                            db.AddSelectParameter(TempString.ToString, 0, SearchParameter.ParamTestEnum.Like)
-                            db.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.Or) 'Only return bill payments
+                            db.AddSelectParameter(TempString.ToString, 0, SearchParameter.ParamTestEnum.LikeString)
+                            db.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation) 'Only return bill payments
                             db.AddSelectParameter("TransactionType", Transaction.TransactionType.BillPayment, SearchParameter.ParamTestEnum.Equal, , False, 1)
                             db.AddSelectParameter("TransactionType", Transaction.TransactionType.BillPaymentReissue, SearchParameter.ParamTestEnum.Equal, , False, 1)
                         Case BillPaymentsFindEnum.UnremittedPayments
@@ -171,13 +171,13 @@ Partial Public Class TransactionList
                             db.AddSelectParameter("IsVoided", 0, SearchParameter.ParamTestEnum.Equal)
                             db.AddSelectParameter("Tag", 0, SearchParameter.ParamTestEnum.NotEqual)
                             db.AddSelectParameter("TransactionType", Transaction.TransactionType.BillPayment, SearchParameter.ParamTestEnum.Equal)
-                            db.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.Or)
+                            db.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
                             ' The IN list is ORed with the DateCleared test, so a payment also
                             ' matches when it cleared on or after Value2 even if it does not point
                             ' at one of the given bills.
-                            db.AddSelectParameter(TempString.ToString, 0, SearchParameter.ParamTestEnum.Like, , False, 1)
+                            db.AddSelectParameter(TempString.ToString, 0, SearchParameter.ParamTestEnum.LikeString, , False, 1)
                             db.AddSelectParameter("DateCleared", Value2, SearchParameter.ParamTestEnum.GreaterThanOrEqual, , False, 1)
-                            db.AddSelectGroup(2, 0, SearchParameterGroup.LogicalOperationEnum.Or)
+                            db.AddSelectGroup(2, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
                             ' Value1 may match either the primary or the secondary entity.
                             db.AddSelectParameter("PrimaryEntityID", Value1, SearchParameter.ParamTestEnum.Equal, , False, 2)
                             db.AddSelectParameter("SecEntityID", Value1, SearchParameter.ParamTestEnum.Equal, , False, 2)
@@ -203,8 +203,8 @@ Partial Public Class TransactionList
                 db.AddSelectParameter("DatePosted", EndDate, SearchParameter.ParamTestEnum.LessThanOrEqual)
                 Select Case Type
                     Case BillPaymentsFindEnum.BillPayments
-                        db.AddSelectParameter(TempString.ToString, 0, SearchParameter.ParamTestEnum.Like)
-                        db.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.Or) 'Only return payments
+                        db.AddSelectParameter(TempString.ToString, 0, SearchParameter.ParamTestEnum.LikeString)
+                        db.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation) 'Only return payments
                         db.AddSelectParameter("TransactionType", Transaction.TransactionType.BillPayment, SearchParameter.ParamTestEnum.Equal, , False, 1)
                         db.AddSelectParameter("TransactionType", Transaction.TransactionType.BillPaymentReissue, SearchParameter.ParamTestEnum.Equal, , False, 1)
                     Case BillPaymentsFindEnum.UnremittedPayments
@@ -213,10 +213,10 @@ Partial Public Class TransactionList
                         db.AddSelectParameter("IsVoided", 0, SearchParameter.ParamTestEnum.Equal)
                         db.AddSelectParameter("Tag", 0, SearchParameter.ParamTestEnum.NotEqual)
                         db.AddSelectParameter("TransactionType", Transaction.TransactionType.BillPayment, SearchParameter.ParamTestEnum.Equal)
-                        db.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.Or)
-                        db.AddSelectParameter(TempString.ToString, 0, SearchParameter.ParamTestEnum.Like, , False, 1)
+                        db.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                        db.AddSelectParameter(TempString.ToString, 0, SearchParameter.ParamTestEnum.LikeString, , False, 1)
                         db.AddSelectParameter("DateCleared", Value2, SearchParameter.ParamTestEnum.GreaterThanOrEqual, , False, 1)
-                        db.AddSelectGroup(2, 0, SearchParameterGroup.LogicalOperationEnum.Or)
+                        db.AddSelectGroup(2, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
                         db.AddSelectParameter("PrimaryEntityID", Value1, SearchParameter.ParamTestEnum.Equal, , False, 2)
                         db.AddSelectParameter("SecEntityID", Value1, SearchParameter.ParamTestEnum.Equal, , False, 2)
                 End Select
@@ -263,20 +263,20 @@ Partial Public Class TransactionList
                     TempString.Append(")")
                     Select Case Type
                         Case OrigTransFindEnum.Bills
-                            db.AddSelectParameter(TempString.ToString, 0, SearchParameter.ParamTestEnum.Like)
+                            db.AddSelectParameter(TempString.ToString, 0, SearchParameter.ParamTestEnum.LikeString)
 							db.AddJoinParameter("Transactions.TransactionID", "TransactionDetails.TransactionID")
 							db.AddSelectParameter("IsVoided", 0, SearchParameter.ParamTestEnum.Equal)
                             db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bill, SearchParameter.ParamTestEnum.Equal)
 							db.AddSelectParameter("Tag", 0, SearchParameter.ParamTestEnum.NotEqual)
-							db.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.Or)
+							db.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
 							' Group 2 is nested inside group 1 and ANDs the two date bounds, so
 							' group 1 reads: ID in list OR ScheduledPaymentDate between Value1 and
 							' Value2.
-							db.AddSelectGroup(2, 1, SearchParameterGroup.LogicalOperationEnum.And)
+							db.AddSelectGroup(2, 1, SearchParameterGroup.LogicalOperationEnum.AndOperation)
                             db.AddSelectParameter("ScheduledPaymentDate", Value1, SearchParameter.ParamTestEnum.GreaterThanOrEqual, , , 2)
                             db.AddSelectParameter("ScheduledPaymentDate", Value2, SearchParameter.ParamTestEnum.LessThanOrEqual, , , 2)
-                            db.AddSelectParameter(TempString.ToString, 0, SearchParameter.ParamTestEnum.Like, , False, 1)
-                            db.AddSelectGroup(3, 0, SearchParameterGroup.LogicalOperationEnum.Or)
+                            db.AddSelectParameter(TempString.ToString, 0, SearchParameter.ParamTestEnum.LikeString, , False, 1)
+                            db.AddSelectGroup(3, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
                             db.AddSelectParameter("PrimaryEntityID", Value3, SearchParameter.ParamTestEnum.Equal, , False, 3)
                             db.AddSelectParameter("SecEntityID", Value3, SearchParameter.ParamTestEnum.Equal, , False, 3)
                     End Select
@@ -294,17 +294,17 @@ Partial Public Class TransactionList
                 TempString.Append(")")
                 Select Case Type
                     Case OrigTransFindEnum.Bills
-                        db.AddSelectParameter(TempString.ToString, 0, SearchParameter.ParamTestEnum.Like)
+                        db.AddSelectParameter(TempString.ToString, 0, SearchParameter.ParamTestEnum.LikeString)
                         db.AddJoinParameter("Transactions.TransactionID", "TransactionDetails.TransactionID")
                         db.AddSelectParameter("IsVoided", 0, SearchParameter.ParamTestEnum.Equal)
                         db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bill, SearchParameter.ParamTestEnum.Equal)
                         db.AddSelectParameter("Tag", 0, SearchParameter.ParamTestEnum.NotEqual)
-                        db.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.Or)
-                        db.AddSelectGroup(2, 1, SearchParameterGroup.LogicalOperationEnum.And)
+                        db.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                        db.AddSelectGroup(2, 1, SearchParameterGroup.LogicalOperationEnum.AndOperation)
                         db.AddSelectParameter("ScheduledPaymentDate", Value1, SearchParameter.ParamTestEnum.GreaterThanOrEqual, , , 2)
                         db.AddSelectParameter("ScheduledPaymentDate", Value2, SearchParameter.ParamTestEnum.LessThanOrEqual, , , 2)
-                        db.AddSelectParameter(TempString.ToString, 0, SearchParameter.ParamTestEnum.Like, , False, 1)
-                        db.AddSelectGroup(3, 0, SearchParameterGroup.LogicalOperationEnum.Or)
+                        db.AddSelectParameter(TempString.ToString, 0, SearchParameter.ParamTestEnum.LikeString, , False, 1)
+                        db.AddSelectGroup(3, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
                         db.AddSelectParameter("PrimaryEntityID", Value3, SearchParameter.ParamTestEnum.Equal, , False, 3)
                         db.AddSelectParameter("SecEntityID", Value3, SearchParameter.ParamTestEnum.Equal, , False, 3)
                 End Select
@@ -391,10 +391,10 @@ Partial Public Class TransactionList
         db.AddSelectParameter("IsVoided", 0, SearchParameter.ParamTestEnum.Equal)
         ' The expression passed as the field keeps only bills with an unpaid balance; written 100
         ' and cleared 40 leaves 60, so that bill is kept.
-        db.AddSelectParameter("WriteAmount - ClrAmount > 0", 0, SearchParameter.ParamTestEnum.Like)
+        db.AddSelectParameter("WriteAmount - ClrAmount > 0", 0, SearchParameter.ParamTestEnum.LikeString)
         db.AddSelectParameter("PrimaryEntityID", entityIDList, SearchParameter.ParamTestEnum.InList)
         ' With test None this adds no condition, only an ascending sort by PrimaryEntityID.
-        db.AddSelectParameter("PrimaryEntityID", 0, SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending)
+        db.AddSelectParameter("PrimaryEntityID", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
         ' ClearResults False appends these bills to rows already loaded.
         db.DBSelectQuery(ClearResults, _ds, da)
     End Sub
@@ -405,7 +405,7 @@ Partial Public Class TransactionList
 
         Me.Clear()
         ' Group 1 ORs the four document types; every other condition is ANDed with that group.
-        db.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.Or)
+        db.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
         db.AddSelectParameter("TransactionType", Transaction.TransactionType.CustomerInvoice, SearchParameter.ParamTestEnum.Equal, , False, 1)
         db.AddSelectParameter("TransactionType", Transaction.TransactionType.POReceipt, SearchParameter.ParamTestEnum.Equal, , False, 1)
         db.AddSelectParameter("TransactionType", Transaction.TransactionType.PurchaseOrder, SearchParameter.ParamTestEnum.Equal, , False, 1)

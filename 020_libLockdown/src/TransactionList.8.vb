@@ -663,7 +663,7 @@ Public Class TransactionTypesList
     ''' Routes the base collection's default indexer to Item, so base-class indexing returns typed
     ''' TransactionType wrappers.
     ''' </summary>
-    Default Protected Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
+    Protected Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
         Get
             Return Item(index)
         End Get

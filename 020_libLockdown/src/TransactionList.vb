@@ -30,8 +30,8 @@ Partial Public Class TransactionList
         Dim DbAdptr As IDbDataAdapter = GlobalSettings.Database.TableAdapters.Transactions.DataAdapter
         Dim db As clDatabase.Database = GlobalSettings.Database
 
-        db.AddSelectParameter("DatePosted", StartDate, clDatabase.SearchParameter.ParamTestEnum.GreaterThanEqualTo)
-        db.AddSelectParameter("DatePosted", EndDate, clDatabase.SearchParameter.ParamTestEnum.LessThanEqualTo)
+        db.AddSelectParameter("DatePosted", StartDate, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual)
+        db.AddSelectParameter("DatePosted", EndDate, clDatabase.SearchParameter.ParamTestEnum.LessThanOrEqual)
 
         Select Case Type
             Case DBCountEnum.IndigentEligibleCommissaryPurchases
@@ -39,25 +39,25 @@ Partial Public Class TransactionList
                 ' so the type test reads (Bill and SecEntityID = Value2) or
                 ' CollectAllowanceDisburse. The untagged PrimaryEntityID, IsVoided and date tests
                 ' apply to every row.
-                db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.LogicalOr)
-                db.AddSelectGroup(2, 1, clDatabase.SearchParameterGroup.LogicalOperationEnum.LogicalAnd)
+                db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                db.AddSelectGroup(2, 1, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
 
-                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bill, clDatabase.SearchParameter.ParamTestEnum.Equals, clDatabase.SearchParameter.OrderCriteriaEnum.NotSet, False, 2)
-                db.AddSelectParameter("SecEntityID", Value2, clDatabase.SearchParameter.ParamTestEnum.Equals, clDatabase.SearchParameter.OrderCriteriaEnum.NotSet, False, 2)
-                db.AddSelectParameter("TransactionType", Transaction.TransactionType.CollectAllowanceDisburse, clDatabase.SearchParameter.ParamTestEnum.Equals, clDatabase.SearchParameter.OrderCriteriaEnum.NotSet, False, 1)
-                db.AddSelectParameter("PrimaryEntityID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equals)
-                db.AddSelectParameter("IsVoided", 0, clDatabase.SearchParameter.ParamTestEnum.Equals)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bill, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 2)
+                db.AddSelectParameter("SecEntityID", Value2, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 2)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.CollectAllowanceDisburse, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("PrimaryEntityID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("IsVoided", 0, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
                 Return db.DBCountQuery(DbAdptr, "TransactionID")
             Case DBCountEnum.BillsByInvoiceID
-                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bill, clDatabase.SearchParameter.ParamTestEnum.Equals)
-                db.AddSelectParameter("InvoiceID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equals)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bill, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("InvoiceID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 Return db.DBCountQuery(DbAdptr, "TransactionID")
             Case DBCountEnum.BondPaymentByChildID
-                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bill, clDatabase.SearchParameter.ParamTestEnum.Equals)
-                db.AddSelectParameter("AddType", Transaction.BillTypeEnum.Bond, clDatabase.SearchParameter.ParamTestEnum.Equals)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bill, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("AddType", Transaction.BillTypeEnum.Bond, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 ' Counts bond bills whose parent transaction is Value1.
-                db.AddSelectParameter("ParentTransactionID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equals)
+                db.AddSelectParameter("ParentTransactionID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 Return db.DBCountQuery(DbAdptr, "TransactionID")
         End Select
 
@@ -71,47 +71,47 @@ Partial Public Class TransactionList
         Dim db As clDatabase.Database = GlobalSettings.Database
 
 
-        db.AddSelectParameter("DatePosted", StartDate, clDatabase.SearchParameter.ParamTestEnum.GreaterThanEqualTo)
-        db.AddSelectParameter("DatePosted", EndDate, clDatabase.SearchParameter.ParamTestEnum.LessThanEqualTo)
+        db.AddSelectParameter("DatePosted", StartDate, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual)
+        db.AddSelectParameter("DatePosted", EndDate, clDatabase.SearchParameter.ParamTestEnum.LessThanOrEqual)
 
         Select Case Type
             Case DBSumEnum.WriteAmount
-                db.AddSelectParameter("PrimaryEntityID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equals)
+                db.AddSelectParameter("PrimaryEntityID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 Return db.DBSumQuery(DbAdptr, "WriteAmount")
 
             Case DBSumEnum.ClrAmount
-                db.AddSelectParameter("PrimaryEntityID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equals)
+                db.AddSelectParameter("PrimaryEntityID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 Return db.DBSumQuery(DbAdptr, "ClrAmount")
 
             Case DBSumEnum.UnpaidDebt
-                db.AddSelectParameter("PrimaryEntityID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equals)
-                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bill, clDatabase.SearchParameter.ParamTestEnum.Equals)
-                db.AddSelectParameter("IsVoided", 0, clDatabase.SearchParameter.ParamTestEnum.Equals)
+                db.AddSelectParameter("PrimaryEntityID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bill, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("IsVoided", 0, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
                 ' Outstanding balance per bill: written 50 and cleared 20 leaves 30 owed.
                 Return db.DBSumQuery(DbAdptr, "WriteAmount - ClrAmount")
 
             Case DBSumEnum.UnpaidAutoTransID
-                db.AddSelectParameter("AutoTransactionID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equals)
+                db.AddSelectParameter("AutoTransactionID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 Return db.DBSumQuery(DbAdptr, "WriteAmount - ClrAmount")
 
             Case DBSumEnum.AutoTransID
-                db.AddSelectParameter("AutoTransactionID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equals)
+                db.AddSelectParameter("AutoTransactionID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 Return db.DBSumQuery(DbAdptr, "WriteAmount")
 
             Case DBSumEnum.MoneyReceipts
-                db.AddSelectParameter("PrimaryEntityID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equals)
-                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Add, clDatabase.SearchParameter.ParamTestEnum.Equals)
-                db.AddSelectParameter("IsVoided", 0, clDatabase.SearchParameter.ParamTestEnum.Equals)
+                db.AddSelectParameter("PrimaryEntityID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Add, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("IsVoided", 0, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
                 Return db.DBSumQuery(DbAdptr, "ClrAmount")
 
             Case DBSumEnum.FundCreditsIncludeGCs
                 ' SecEntityID here is the entity credited by the bill, so gift-card bills are
                 ' included.
-                db.AddSelectParameter("SecEntityID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equals)
-                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bill, clDatabase.SearchParameter.ParamTestEnum.Equals)
-                db.AddSelectParameter("IsVoided", 0, clDatabase.SearchParameter.ParamTestEnum.Equals)
+                db.AddSelectParameter("SecEntityID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bill, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("IsVoided", 0, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
                 Return db.DBSumQuery(DbAdptr, "ClrAmount")
 
@@ -119,33 +119,33 @@ Partial Public Class TransactionList
             ' FundCreditsIncludeGCs, for rows with a non-null PrimaryEntityID. A NULL there
             ' matches neither the <> nor the = test.
             Case DBSumEnum.FundCreditsExcludeGCs
-                db.AddSelectParameter("SecEntityID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equals)
+                db.AddSelectParameter("SecEntityID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 db.AddSelectParameter("PrimaryEntityID", GlobalSettings.UserOptions.GiftCardEntityID, clDatabase.SearchParameter.ParamTestEnum.NotEqual)
-                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bill, clDatabase.SearchParameter.ParamTestEnum.Equals)
-                db.AddSelectParameter("IsVoided", 0, clDatabase.SearchParameter.ParamTestEnum.Equals)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bill, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("IsVoided", 0, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
                 Return db.DBSumQuery(DbAdptr, "ClrAmount")
 
             Case DBSumEnum.GiftCards
-                db.AddSelectParameter("PrimaryEntityID", GlobalSettings.UserOptions.GiftCardEntityID, clDatabase.SearchParameter.ParamTestEnum.Equals)
-                db.AddSelectParameter("SecEntityID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equals)
-                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bill, clDatabase.SearchParameter.ParamTestEnum.Equals)
-                db.AddSelectParameter("IsVoided", 0, clDatabase.SearchParameter.ParamTestEnum.Equals)
+                db.AddSelectParameter("PrimaryEntityID", GlobalSettings.UserOptions.GiftCardEntityID, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("SecEntityID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bill, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("IsVoided", 0, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
                 Return db.DBSumQuery(DbAdptr, "ClrAmount")
 
             Case DBSumEnum.HoldReleasesAsMoneyReceipts
-                db.AddSelectParameter("TransactionType", Transaction.TransactionType.HeldFundsRelease, clDatabase.SearchParameter.ParamTestEnum.Equals)
-                db.AddSelectParameter("PrimaryEntityID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equals)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.HeldFundsRelease, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("PrimaryEntityID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 ' Only releases with a TransactionID above Value2 count, so receipts up to that
                 ' transaction are left out.
                 db.AddSelectParameter("TransactionID", Value2, clDatabase.SearchParameter.ParamTestEnum.GreaterThan)
-                db.AddSelectParameter("IsVoided", 0, clDatabase.SearchParameter.ParamTestEnum.Equals)
+                db.AddSelectParameter("IsVoided", 0, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
                 Return db.DBSumQuery(DbAdptr, "ClrAmount")
 
             Case DBSumEnum.HeldAdds
-                db.AddSelectParameter("TransactionType", Transaction.TransactionType.HeldFundsXFER, clDatabase.SearchParameter.ParamTestEnum.Equals)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.HeldFundsXFER, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 ' Value1 is not used in this case; only ParentTransactionID above Value2 limits
                 ' the held transfers.
                 db.AddSelectParameter("ParentTransactionID", Value2, clDatabase.SearchParameter.ParamTestEnum.GreaterThan)
@@ -153,42 +153,42 @@ Partial Public Class TransactionList
                 Return db.DBSumQuery(DbAdptr, "ClrAmount")
 
             Case DBSumEnum.BillsByTagID
-                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bill, clDatabase.SearchParameter.ParamTestEnum.Equals)
-                db.AddSelectParameter("Tag", Value1, clDatabase.SearchParameter.ParamTestEnum.Equals)
-                db.AddSelectParameter("SecEntityId", Value2, clDatabase.SearchParameter.ParamTestEnum.Equals)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bill, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("Tag", Value1, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("SecEntityId", Value2, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 ' When Value3 is true, only cleared bills are summed; otherwise cleared and
                 ' uncleared bills both count.
-                If Value3 Then db.AddSelectParameter("IsCleared", True, clDatabase.SearchParameter.ParamTestEnum.Equals)
+                If Value3 Then db.AddSelectParameter("IsCleared", True, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
                 Return db.DBSumQuery(DbAdptr, "ClrAmount")
             Case DBSumEnum.DebitTimeWithFee
                 db.AddJoinParameter("Transactions.TransactionID", "TransactionDetails.TransactionID")
-                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bill, clDatabase.SearchParameter.ParamTestEnum.Equals)
-                db.AddSelectParameter("PrimaryEntityID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equals)
-                db.AddSelectParameter("SecEntityID", Value2, clDatabase.SearchParameter.ParamTestEnum.Equals)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bill, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("PrimaryEntityID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("SecEntityID", Value2, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
                 ' The join supplies BankingFee: ClrAmount 100 with a fee of 3 adds 97.
                 Return db.DBSumQuery(DbAdptr, "ClrAmount - TransactionDetails.BankingFee")
             Case DBSumEnum.DebitTimeNoFee
-                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bill, clDatabase.SearchParameter.ParamTestEnum.Equals)
-                db.AddSelectParameter("PrimaryEntityID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equals)
-                db.AddSelectParameter("SecEntityID", Value2, clDatabase.SearchParameter.ParamTestEnum.Equals)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bill, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("PrimaryEntityID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("SecEntityID", Value2, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
                 Return db.DBSumQuery(DbAdptr, "ClrAmount")
 
             Case DBSumEnum.UncountedCashByDrawer
-                db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.LogicalOr)
-                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Add, clDatabase.SearchParameter.ParamTestEnum.Equals, clDatabase.SearchParameter.OrderCriteriaEnum.NotSet, False, 1)
-                db.AddSelectParameter("TransactionType", Transaction.TransactionType.AddVoid, clDatabase.SearchParameter.ParamTestEnum.Equals, clDatabase.SearchParameter.OrderCriteriaEnum.NotSet, False, 1)
-                db.AddSelectParameter("TransactionType", Transaction.TransactionType.AddReissue, clDatabase.SearchParameter.ParamTestEnum.Equals, clDatabase.SearchParameter.OrderCriteriaEnum.NotSet, False, 1)
-                db.AddSelectParameter("TransactionType", Transaction.TransactionType.CashDisbursement, clDatabase.SearchParameter.ParamTestEnum.Equals, clDatabase.SearchParameter.OrderCriteriaEnum.NotSet, False, 1)
-                db.AddSelectParameter("TransactionType", Transaction.TransactionType.CashDisbursementVoid, clDatabase.SearchParameter.ParamTestEnum.Equals, clDatabase.SearchParameter.OrderCriteriaEnum.NotSet, False, 1)
-                db.AddSelectParameter("TransactionType", Transaction.TransactionType.CashDisbursementReissue, clDatabase.SearchParameter.ParamTestEnum.Equals, clDatabase.SearchParameter.OrderCriteriaEnum.NotSet, False, 1)
-                db.AddSelectParameter("TransactionType", Transaction.TransactionType.PettyCashReceipt, clDatabase.SearchParameter.ParamTestEnum.Equals, clDatabase.SearchParameter.OrderCriteriaEnum.NotSet, False, 1)
-                db.AddSelectParameter("CashDrawerID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equals)
+                db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Add, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.AddVoid, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.AddReissue, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.CashDisbursement, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.CashDisbursementVoid, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.CashDisbursementReissue, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.PettyCashReceipt, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("CashDrawerID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 ' A MoneyCountID of 0 marks cash not yet taken into a drawer count. Every
                 ' cash-moving type is summed for the drawer, including voids and reissues.
-                db.AddSelectParameter("MoneyCountID", 0, clDatabase.SearchParameter.ParamTestEnum.Equals)
+                db.AddSelectParameter("MoneyCountID", 0, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 Return db.DBSumQuery(DbAdptr, "ClrAmount")
 
         End Select
@@ -205,16 +205,16 @@ Partial Public Class TransactionList
 
         Select Case Type
             Case DBSumEnum.UncountedCashByDrawer
-                db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.LogicalOr)
-                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Add, clDatabase.SearchParameter.ParamTestEnum.Equals, clDatabase.SearchParameter.OrderCriteriaEnum.NotSet, False, 1)
-                db.AddSelectParameter("TransactionType", Transaction.TransactionType.AddVoid, clDatabase.SearchParameter.ParamTestEnum.Equals, clDatabase.SearchParameter.OrderCriteriaEnum.NotSet, False, 1)
-                db.AddSelectParameter("TransactionType", Transaction.TransactionType.AddReissue, clDatabase.SearchParameter.ParamTestEnum.Equals, clDatabase.SearchParameter.OrderCriteriaEnum.NotSet, False, 1)
-                db.AddSelectParameter("TransactionType", Transaction.TransactionType.CashDisbursement, clDatabase.SearchParameter.ParamTestEnum.Equals, clDatabase.SearchParameter.OrderCriteriaEnum.NotSet, False, 1)
-                db.AddSelectParameter("TransactionType", Transaction.TransactionType.CashDisbursementVoid, clDatabase.SearchParameter.ParamTestEnum.Equals, clDatabase.SearchParameter.OrderCriteriaEnum.NotSet, False, 1)
-                db.AddSelectParameter("TransactionType", Transaction.TransactionType.CashDisbursementReissue, clDatabase.SearchParameter.ParamTestEnum.Equals, clDatabase.SearchParameter.OrderCriteriaEnum.NotSet, False, 1)
-                db.AddSelectParameter("TransactionType", Transaction.TransactionType.PettyCashReceipt, clDatabase.SearchParameter.ParamTestEnum.Equals, clDatabase.SearchParameter.OrderCriteriaEnum.NotSet, False, 1)
-                db.AddSelectParameter("CashDrawerID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equals)
-                db.AddSelectParameter("MoneyCountID", 0, clDatabase.SearchParameter.ParamTestEnum.Equals)
+                db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Add, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.AddVoid, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.AddReissue, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.CashDisbursement, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.CashDisbursementVoid, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.CashDisbursementReissue, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.PettyCashReceipt, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("CashDrawerID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("MoneyCountID", 0, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 Return db.DBSumQuery(DbAdptr, "ClrAmount")
         End Select
 
@@ -261,39 +261,39 @@ Partial Public Class TransactionList
         If ClearRecords Then Clear()
         _iCurrentRow = 0
 
-        db.AddSelectParameter("DatePosted", EndDate, clDatabase.SearchParameter.ParamTestEnum.LessThanEqualTo)
-        db.AddSelectParameter("DatePosted", StartDate, clDatabase.SearchParameter.ParamTestEnum.GreaterThanEqualTo)
+        db.AddSelectParameter("DatePosted", EndDate, clDatabase.SearchParameter.ParamTestEnum.LessThanOrEqual)
+        db.AddSelectParameter("DatePosted", StartDate, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual)
 
         db.AddJoinParameter("Transactions.TransactionID", "TransactionDetails.TransactionID")
 
-        db.AddSelectParameter("TransactionType", Transaction.TransactionType.CustomerInvoice, clDatabase.SearchParameter.ParamTestEnum.Equals)
-        db.AddSelectParameter("IsVoided", 0, clDatabase.SearchParameter.ParamTestEnum.Equals)
-        db.AddSelectParameter("IsPosted", 1, clDatabase.SearchParameter.ParamTestEnum.Equals)
+        db.AddSelectParameter("TransactionType", Transaction.TransactionType.CustomerInvoice, clDatabase.SearchParameter.ParamTestEnum.Equal)
+        db.AddSelectParameter("IsVoided", 0, clDatabase.SearchParameter.ParamTestEnum.Equal)
+        db.AddSelectParameter("IsPosted", 1, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
         ' A CustomerID of 0 or less adds no customer test and returns invoices for all customers.
-        If CustomerID > 0 Then db.AddSelectParameter("PrimaryEntityID", CustomerID, clDatabase.SearchParameter.ParamTestEnum.Equals)
+        If CustomerID > 0 Then db.AddSelectParameter("PrimaryEntityID", CustomerID, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
         ' The IsIndigent, IsCollect and IsVending tests below read TransactionDetails columns, so
         ' they rely on the join above. Filter values other than Exclude and Only add no test.
-        If IndigentOption = IndigentFilter.Exclude Then db.AddSelectParameter("TransactionDetails.IsIndigent", 0, clDatabase.SearchParameter.ParamTestEnum.Equals)
-        If IndigentOption = IndigentFilter.Only Then db.AddSelectParameter("TransactionDetails.IsIndigent", 1, clDatabase.SearchParameter.ParamTestEnum.Equals)
+        If IndigentOption = IndigentFilter.Exclude Then db.AddSelectParameter("TransactionDetails.IsIndigent", 0, clDatabase.SearchParameter.ParamTestEnum.Equal)
+        If IndigentOption = IndigentFilter.Only Then db.AddSelectParameter("TransactionDetails.IsIndigent", 1, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
-        If CollectOption = CollectFilter.Exclude Then db.AddSelectParameter("TransactionDetails.IsCollect", 0, clDatabase.SearchParameter.ParamTestEnum.Equals)
-        If CollectOption = CollectFilter.Only Then db.AddSelectParameter("TransactionDetails.IsCollect", 1, clDatabase.SearchParameter.ParamTestEnum.Equals)
+        If CollectOption = CollectFilter.Exclude Then db.AddSelectParameter("TransactionDetails.IsCollect", 0, clDatabase.SearchParameter.ParamTestEnum.Equal)
+        If CollectOption = CollectFilter.Only Then db.AddSelectParameter("TransactionDetails.IsCollect", 1, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
         ' Exclude keeps ClrAmount >= 0 and Only keeps negatives, so zero-amount invoices are never
         ' treated as credits.
-        If CreditOption = CreditFilter.Exclude Then db.AddSelectParameter("ClrAmount", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThanEqualTo)
+        If CreditOption = CreditFilter.Exclude Then db.AddSelectParameter("ClrAmount", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual)
         If CreditOption = CreditFilter.Only Then db.AddSelectParameter("ClrAmount", 0, clDatabase.SearchParameter.ParamTestEnum.LessThan)
 
         If VendingOption = VendingFilter.Exclude Then
-            db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.LogicalOr)
-            db.AddSelectParameter("TransactionDetails.IsVending", 0, clDatabase.SearchParameter.ParamTestEnum.Equals, clDatabase.SearchParameter.OrderCriteriaEnum.NotSet, False, 1)
+            db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
+            db.AddSelectParameter("TransactionDetails.IsVending", 0, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
             ' The NULL test keeps invoices whose detail row has no vending flag at all; with only
             ' the = 0 test those rows would drop out of the "exclude vending" result.
-            db.AddSelectParameter("TransactionDetails.IsVending", Nothing, clDatabase.SearchParameter.ParamTestEnum.Is, clDatabase.SearchParameter.OrderCriteriaEnum.NotSet, False, 1)
+            db.AddSelectParameter("TransactionDetails.IsVending", Nothing, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 1)
         ElseIf VendingOption = VendingFilter.Only Then
-            db.AddSelectParameter("TransactionDetails.IsVending", 1, clDatabase.SearchParameter.ParamTestEnum.Equals)
+            db.AddSelectParameter("TransactionDetails.IsVending", 1, clDatabase.SearchParameter.ParamTestEnum.Equal)
         End If
 
         ' ClearRecords is passed on as well, so with False the new rows are added to what _ds
@@ -313,12 +313,12 @@ Partial Public Class TransactionList
         If ClearRecords Then Clear()
         _iCurrentRow = 0
 
-        db.AddSelectParameter("TransactionType", Transaction.TransactionType.CustomerInvoice, clDatabase.SearchParameter.ParamTestEnum.Equals)
-        db.AddSelectParameter("DatePosted", StartDate, clDatabase.SearchParameter.ParamTestEnum.GreaterThanEqualTo)
-        db.AddSelectParameter("DatePosted", EndDate, clDatabase.SearchParameter.ParamTestEnum.LessThanEqualTo)
+        db.AddSelectParameter("TransactionType", Transaction.TransactionType.CustomerInvoice, clDatabase.SearchParameter.ParamTestEnum.Equal)
+        db.AddSelectParameter("DatePosted", StartDate, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual)
+        db.AddSelectParameter("DatePosted", EndDate, clDatabase.SearchParameter.ParamTestEnum.LessThanOrEqual)
         ' NotSet adds no filter; this entry only orders the result newest DatePosted first.
-        db.AddSelectParameter("DatePosted", 0, clDatabase.SearchParameter.ParamTestEnum.NotSet, clDatabase.SearchParameter.OrderCriteriaEnum.Descending)
-        db.AddSelectParameter("IsPosted", 1, clDatabase.SearchParameter.ParamTestEnum.Equals)
+        db.AddSelectParameter("DatePosted", 0, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Descending)
+        db.AddSelectParameter("IsPosted", 1, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
         db.DBSelectQuery(ClearRecords, _ds, DbAdptr)
 

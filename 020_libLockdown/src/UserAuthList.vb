@@ -76,29 +76,29 @@ Public Class UserAuthList
         _iCurrentRow = 0
         Select Case Type
             Case DBFindEnum.ByUserAuthID
-                db.AddSelectParameter("UserAuthID", Value, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("UserAuthID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
             Case DBFindEnum.AllByDate
                 ' Group 1 joins its members with Or, and the last argument of each parameter picks
                 ' its group. An AccessEnd before EndDate and an AccessEnd of 1/1/1900 are
                 ' therefore alternatives, while AccessStart applies on its own.
-                db.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.[Or])
+                db.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
                 db.AddSelectParameter("AccessStart", StartDate, SearchParameter.ParamTestEnum.GreaterThan, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
                 db.AddSelectParameter("AccessEnd", EndDate, SearchParameter.ParamTestEnum.LessThan, SearchParameter.OrderCriteriaEnum.Ascending, False, 1)
-                db.AddSelectParameter("AccessEnd", #1/1/1900#, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("AccessEnd", #1/1/1900#, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 1)
             Case DBFindEnum.AllForUserByDate
-                db.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.[Or])
+                db.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
                 db.AddSelectParameter("AccessStart", StartDate, SearchParameter.ParamTestEnum.GreaterThan, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
                 db.AddSelectParameter("AccessEnd", EndDate, SearchParameter.ParamTestEnum.LessThan, SearchParameter.OrderCriteriaEnum.Ascending, False, 1)
-                db.AddSelectParameter("AccessEnd", #1/1/1900#, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 1)
-                db.AddSelectParameter("UserID", Value, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("AccessEnd", #1/1/1900#, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("UserID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
             Case DBFindEnum.NeedingCleanup
                 ' Returns rows whose heartbeat is older than Value and whose AccessEnd still holds
                 ' 1/1/1900.
                 db.AddSelectParameter("AccessHeartbeat", Value, SearchParameter.ParamTestEnum.LessThan, SearchParameter.OrderCriteriaEnum.None, False, 0)
-                db.AddSelectParameter("AccessEnd", #1/1/1900#, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("AccessEnd", #1/1/1900#, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
             Case DBFindEnum.LastAttemptsForUsername
-                db.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.[Or])
-                db.AddSelectParameter("Username", Value, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                db.AddSelectParameter("Username", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                 db.AddSelectParameter("UserAuthID", EndDate, SearchParameter.ParamTestEnum.LessThan, SearchParameter.OrderCriteriaEnum.Descending, False, 1)
         End Select
         If Top > 0 Then

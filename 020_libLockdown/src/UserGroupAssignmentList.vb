@@ -45,15 +45,15 @@ Public Class UserGroupAssignmentList
             Me._iCurrentRow = 0
             Select Case Type
                 Case DBFindEnum.ByID
-                    .DBSelectQuery(True, _ds, adapter, "GroupAssignmentID", Value, SearchParameter.ParamTestEnum.Equals)
+                    .DBSelectQuery(True, _ds, adapter, "GroupAssignmentID", Value, SearchParameter.ParamTestEnum.Equal)
                 Case DBFindEnum.All
                     ' GroupAssignmentID <> 0 serves as a match-all condition, and Value is ignored
                     ' for this case.
-                    .DBSelectQuery(True, _ds, adapter, "GroupAssignmentID", "0", SearchParameter.ParamTestEnum.NotEquals)
+                    .DBSelectQuery(True, _ds, adapter, "GroupAssignmentID", "0", SearchParameter.ParamTestEnum.NotEqual)
                 Case DBFindEnum.ByGroupID
-                    .DBSelectQuery(True, _ds, adapter, "GroupID", Value, SearchParameter.ParamTestEnum.Equals)
+                    .DBSelectQuery(True, _ds, adapter, "GroupID", Value, SearchParameter.ParamTestEnum.Equal)
                 Case DBFindEnum.ByUserID
-                    .DBSelectQuery(True, _ds, adapter, "UserID", Value, SearchParameter.ParamTestEnum.Equals)
+                    .DBSelectQuery(True, _ds, adapter, "UserID", Value, SearchParameter.ParamTestEnum.Equal)
             End Select
         End With
     End Function

@@ -72,85 +72,85 @@ Public Class UserList
                 Case DBFindEnum.AllActiveUsers
                     ' Groups live in the same table as users, marked by IsGroupTemplate = 1; users
                     ' have 0. Internal accounts are marked by IsInternal = 1.
-                    .AddSelectParameter("IsGroupTemplate", "0", SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
-                    .AddSelectParameter("IsInternal", "0", SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
-                    .DBSelectQuery(ClearRecords, _ds, adapter, "IsActive", "1", SearchParameter.ParamTestEnum.Equals)
+                    .AddSelectParameter("IsGroupTemplate", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .AddSelectParameter("IsInternal", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .DBSelectQuery(ClearRecords, _ds, adapter, "IsActive", "1", SearchParameter.ParamTestEnum.Equal)
                 Case DBFindEnum.ByUserName
-                    .DBSelectQuery(ClearRecords, _ds, adapter, "Username", Value, SearchParameter.ParamTestEnum.Equals)
+                    .DBSelectQuery(ClearRecords, _ds, adapter, "Username", Value, SearchParameter.ParamTestEnum.Equal)
                 Case DBFindEnum.ByUserID
-                    .DBSelectQuery(ClearRecords, _ds, adapter, "UserID", Value, SearchParameter.ParamTestEnum.Equals)
+                    .DBSelectQuery(ClearRecords, _ds, adapter, "UserID", Value, SearchParameter.ParamTestEnum.Equal)
                 Case DBFindEnum.AllUsers
-                    .AddSelectParameter("IsInternal", "0", SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
-                    .DBSelectQuery(ClearRecords, _ds, adapter, "IsGroupTemplate", "0", SearchParameter.ParamTestEnum.Equals)
+                    .AddSelectParameter("IsInternal", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .DBSelectQuery(ClearRecords, _ds, adapter, "IsGroupTemplate", "0", SearchParameter.ParamTestEnum.Equal)
                 Case DBFindEnum.AllGroups
-                    .AddSelectParameter("IsInternal", "0", SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
-                    .DBSelectQuery(ClearRecords, _ds, adapter, "IsGroupTemplate", "1", SearchParameter.ParamTestEnum.Equals)
+                    .AddSelectParameter("IsInternal", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .DBSelectQuery(ClearRecords, _ds, adapter, "IsGroupTemplate", "1", SearchParameter.ParamTestEnum.Equal)
                 Case DBFindEnum.AllActiveGroups
-                    .AddSelectParameter("IsInternal", "0", SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
-                    .AddSelectParameter("IsGroupTemplate", "1", SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
-                    .AddSelectParameter("IsActive", "1", SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .AddSelectParameter("IsInternal", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .AddSelectParameter("IsGroupTemplate", "1", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .AddSelectParameter("IsActive", "1", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                     ' Inactive groups and internal accounts are left out.
                     .DBSelectQuery(ClearRecords, _ds, adapter)
                 Case DBFindEnum.AllUsersAndGroups
                     ' We should be able to search across deleted users to see warning for existing ones.
-                    .AddSelectParameter("IsInternal", "0", SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .AddSelectParameter("IsInternal", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                     ' UserID <> 0 serves as a match-all condition, so inactive rows are included,
                     ' but internal ones are not.
-                    .DBSelectQuery(ClearRecords, _ds, adapter, "UserID", "0", SearchParameter.ParamTestEnum.NotEquals)
+                    .DBSelectQuery(ClearRecords, _ds, adapter, "UserID", "0", SearchParameter.ParamTestEnum.NotEqual)
                 Case DBFindEnum.AllActiveUsersAndGroups
-                    .AddSelectParameter("IsInternal", "0", SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
-                    .DBSelectQuery(ClearRecords, _ds, adapter, "IsActive", "1", SearchParameter.ParamTestEnum.Equals)
+                    .AddSelectParameter("IsInternal", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .DBSelectQuery(ClearRecords, _ds, adapter, "IsActive", "1", SearchParameter.ParamTestEnum.Equal)
                 Case DBFindEnum.InternalUsers
-                    .DBSelectQuery(ClearRecords, _ds, adapter, "IsInternal", "1", SearchParameter.ParamTestEnum.Equals)
+                    .DBSelectQuery(ClearRecords, _ds, adapter, "IsInternal", "1", SearchParameter.ParamTestEnum.Equal)
                 Case DBFindEnum.AllPlusInternal
                     ' Users only, including inactive and internal ones.
-                    .DBSelectQuery(ClearRecords, _ds, adapter, "IsGroupTemplate", "0", SearchParameter.ParamTestEnum.Equals)
+                    .DBSelectQuery(ClearRecords, _ds, adapter, "IsGroupTemplate", "0", SearchParameter.ParamTestEnum.Equal)
                 Case DBFindEnum.ByDefaultFacilityID
-                    .DBSelectQuery(ClearRecords, _ds, adapter, "DefaultFacilityID", Value, SearchParameter.ParamTestEnum.Equals)
+                    .DBSelectQuery(ClearRecords, _ds, adapter, "DefaultFacilityID", Value, SearchParameter.ParamTestEnum.Equal)
                 Case DBFindEnum.AllUsersAndGroupsPlusInternal
                     ' Match-all again, this time with no IsInternal condition, so every user,
                     ' group and internal account is returned.
-                    .DBSelectQuery(ClearRecords, _ds, adapter, "UserID", "0", SearchParameter.ParamTestEnum.NotEquals)
+                    .DBSelectQuery(ClearRecords, _ds, adapter, "UserID", "0", SearchParameter.ParamTestEnum.NotEqual)
                 Case DBFindEnum.UsersInGroupList
                     ' Value is passed as an InList parameter and must be a list of UserIDs, such
                     ' as the string built by UserGroupAssignmentList.MakeUserAssignmentListString.
                     .AddSelectParameter("UserID", Value, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None, False, 0)
                     .DBSelectQuery(ClearRecords, _ds, adapter)
                 Case DBFindEnum.ActiveByDefaultFacilityID
-                    .AddSelectParameter("IsActive", "1", SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
-                    .DBSelectQuery(ClearRecords, _ds, adapter, "DefaultFacilityID", Value, SearchParameter.ParamTestEnum.Equals)
+                    .AddSelectParameter("IsActive", "1", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .DBSelectQuery(ClearRecords, _ds, adapter, "DefaultFacilityID", Value, SearchParameter.ParamTestEnum.Equal)
                 Case DBFindEnum.ByBarcode
                     ' The barcode is held in UserIDString.
-                    .AddSelectParameter("UserIDString", Value, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .AddSelectParameter("UserIDString", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                     .DBSelectQuery(ClearRecords, _ds, adapter)
                 Case DBFindEnum.LockdownUser
                     ' The user name is fixed and Value is ignored.
-                    .AddSelectParameter("UserName", "LOCKDOWN", SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .AddSelectParameter("UserName", "LOCKDOWN", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                     .DBSelectQuery(ClearRecords, _ds, adapter)
                 Case DBFindEnum.ByCashDrawerID
-                    .AddSelectParameter("CashDrawerID", Value, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .AddSelectParameter("CashDrawerID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                     .DBSelectQuery(ClearRecords, _ds, adapter)
                 Case DBFindEnum.ActiveUsersByAccountType
-                    .AddSelectParameter("AccountType", Value, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
-                    .AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
-                    .AddSelectParameter("IsGroupTemplate", 0, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
-                    .AddSelectParameter("IsInternal", 0, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .AddSelectParameter("AccountType", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .AddSelectParameter("IsGroupTemplate", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .AddSelectParameter("IsInternal", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                     .DBSelectQuery(ClearRecords, _ds, adapter)
                 Case DBFindEnum.ActiveImportedUsers
                     ' AccountType is fixed to Facility and Value is ignored.
-                    .AddSelectParameter("AccountType", User.AccountTypeEnum.Facility, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
-                    .AddSelectParameter("IsGroupTemplate", "0", SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
-                    .AddSelectParameter("IsInternal", "0", SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
-                    .AddSelectParameter("IsImported", "1", SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
-                    .AddSelectParameter("IsActive", "1", SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .AddSelectParameter("AccountType", User.AccountTypeEnum.Facility, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .AddSelectParameter("IsGroupTemplate", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .AddSelectParameter("IsInternal", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .AddSelectParameter("IsImported", "1", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .AddSelectParameter("IsActive", "1", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                     .DBSelectQuery(ClearRecords, _ds, adapter)
                 Case DBFindEnum.ATMLogin
                     ' Matches on user name among active, non-group, non-internal users only; no
                     ' password or other credential is compared here.
-                    .AddSelectParameter("UserName", Value, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
-                    .AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
-                    .AddSelectParameter("IsGroupTemplate", 0, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
-                    .AddSelectParameter("IsInternal", 0, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .AddSelectParameter("UserName", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .AddSelectParameter("IsGroupTemplate", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .AddSelectParameter("IsInternal", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                     .DBSelectQuery(ClearRecords, _ds, adapter)
                 Case DBFindEnum.ActiveGroupsAssignedToUser
                     ' Groups are rows of Users, and an assignment's GroupID holds the group's
@@ -158,9 +158,9 @@ Public Class UserList
                     ' column.
                     .AddJoinParameter("Users.UserID", "UserGroupAssignments.GroupID")
                     ' Here Value is the UserID of the member, not of the group.
-                    .AddSelectParameter("UserGroupAssignments.UserID", Value, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
-                    .AddSelectParameter("Users.IsActive", 1, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
-                    .AddSelectParameter("Users.IsGroupTemplate", 1, SearchParameter.ParamTestEnum.Equals, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .AddSelectParameter("UserGroupAssignments.UserID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .AddSelectParameter("Users.IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .AddSelectParameter("Users.IsGroupTemplate", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                     .DBSelectQuery(ClearRecords, _ds, adapter)
             End Select
         End With

@@ -43,12 +43,6 @@ Partial Public Class UserOptions
         End Get
     End Property
 
-    ''' <summary>
-    ''' This holds the stored key for UsePositivePayExportFrequency; it is not a literal. It must
-    ''' contain the key before the public property is read or written, because the save, the load
-    ''' and the ControlHash entry all take their key from it.
-    ''' </summary>
-    Private Property sUsePositivePayExportFrequency As String
     Public Property UsePositivePayExportFrequency(Optional ControlName As String = "") As Boolean
         Set(value As Boolean)
             ' The Boolean is passed without ToString, unlike the other Boolean setters, so its
@@ -61,11 +55,6 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB(sUsePositivePayExportFrequency, False, GlobalSettings.Database, True, False)
         End Get
     End Property
-    ''' <summary>
-    ''' This holds the stored key for PositivePayExportFrequencyMinutes. It must be set before that
-    ''' property is used, because the save, the load and the ControlHash entry all rely on it.
-    ''' </summary>
-    Private Property sPositivePayExportFrequencyMinutes As String
     Public Property PositivePayExportFrequencyMinutes(Optional ControlName As String = "") As Integer
         Set(value As Integer)
             _Registry.SaveSettingDB(sPositivePayExportFrequencyMinutes, value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
@@ -77,11 +66,6 @@ Partial Public Class UserOptions
         End Get
     End Property
 
-    ''' <summary>
-    ''' This holds the stored key for LastAutoPositivePayExportTime. It must be set before that
-    ''' property is used, because the save, the load and the ControlHash entry all rely on it.
-    ''' </summary>
-    Private Property sLastAutoPositivePayExportTime As String
     Public Property LastAutoPositivePayExportTime(Optional ControlName As String = "") As Date
         Set(value As Date)
             ' The Date is passed without ToString, so the stored text format comes from

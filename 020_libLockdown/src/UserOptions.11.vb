@@ -7,13 +7,6 @@ Imports System.ServiceModel.Security
 Partial Public Class UserOptions
 
 
-  Public WriteOnly Property MoneyGramDepositV2Enabled(Optional ByVal ControlName As String = "") As Boolean
-    Set(ByVal Value As Boolean)
-      ' Write-only: there is no getter, so this class never records a control for this option in
-      ' ControlHash.
-      _Registry.SaveSettingDB("MoneyGramDepositV2Enabled", Value.ToString, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, True, Globals.GlobalSettings.Database, True)
-    End Set
-  End Property
 
   Public Property MoneyGramDepositV2Path(Optional ControlName As String = "") As String
     Get
@@ -136,7 +129,7 @@ Partial Public Class UserOptions
         ' setting already resolves at.
         Dim existingPriority = _Registry.GetSettingPriorityDB("UnclaimedFundsLetterTemplate", Globals.GlobalSettings.Database)
         ' A setting with no recorded level (Unknown) has its file copied at site-folder level.
-        SharedDocument.Update(Value, SharedDocument.GenericTemplateFileNames.UnclaimedFundsLetter, SharedDocument.FileTypes.GenericTemplate, If(existingPriority = Registry.Priority.Unknown, Registry.Priority.SiteFolder, existingPriority))
+        SharedDocument.Update(Value, SharedDocument.GenericTemplateFileNames.UnclaimedFundsLetter, SharedDocument.FileTypes.GenericTemplate, If(existingPriority = Registry.Priority.NoneAssigned, Registry.Priority.Site, existingPriority))
       End If
       ' This runs after the copy, so if SharedDocument.Update throws, the path is not saved. Value
       ' must not be Nothing because ToString is called on it. An empty string is saved as is.
@@ -356,11 +349,17 @@ Partial Public Class UserOptions
   ''' <summary>
   ''' Read-only: this option cannot be saved through this class.
   ''' </summary>
-  Public ReadOnly Property EnableACECashlessInterface(Optional ControlName As String = "") As Boolean
+  Public Property EnableACECashlessInterface(Optional ControlName As String = "") As Boolean
     Get
       If ControlName.Length > 0 Then ControlHash.Add(ControlName, "EnableACECashlessInterface")
       Return _Registry.GetSettingDB("EnableACECashlessInterface", "False", Globals.GlobalSettings.Database)
     End Get
+        Set(Value As Boolean)
+            ' Like every setter here, this dereferences Globals.GlobalSettings.Site, Station and
+            ' CurrentUser. All three must be populated before any option is saved. The ControlName
+            ' argument is ignored on set.
+            _Registry.SaveSettingDB("EnableACECashlessInterface", Value.ToString, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, True, Globals.GlobalSettings.Database, True, "")
+        End Set
   End Property
 
 End Class

@@ -1,18 +1,6 @@
 Imports clDatabase
 
 Partial Public Class UserOptions
-    ''' <summary>
-    ''' There is no getter, so this setting cannot be read or entered in ControlHash through this
-    ''' class. ControlName is accepted but not used.
-    ''' </summary>
-    Public WriteOnly Property EnableACECashlessInterface(Optional ControlName As String = "") As Boolean
-        Set(Value As Boolean)
-            ' Like every setter here, this dereferences Globals.GlobalSettings.Site, Station and
-            ' CurrentUser. All three must be populated before any option is saved. The ControlName
-            ' argument is ignored on set.
-            _Registry.SaveSettingDB("EnableACECashlessInterface", Value.ToString, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, True, Globals.GlobalSettings.Database, True, "")
-        End Set
-    End Property
     Public Property NewWorldTelrozaMDInterfaceEnabled(Optional ControlName As String = "") As Boolean
         Get
             ' Passing Nothing explicitly for ControlName throws here, because .Length is read on
@@ -174,10 +162,10 @@ Partial Public Class UserOptions
         End Get
         Set(Value As String)
             ' This setter uses a different SaveSettingDB overload. It passes
-            ' Registry.Priority.ReadOnly and no site, station or user IDs, and its boolean flags
+            ' Registry.Priority.Global and no site, station or user IDs, and its boolean flags
             ' differ from the other setters. Keep this call and the getter's arguments in step if
             ' either changes.
-            _Registry.SaveSettingDB("EvtarixZuercherPrivilegeList", Value.ToString, Registry.Priority.ReadOnly, Globals.GlobalSettings.Database, False, "")
+            _Registry.SaveSettingDB("EvtarixZuercherPrivilegeList", Value.ToString, Registry.Priority.Global, Globals.GlobalSettings.Database, False, "")
         End Set
     End Property
 

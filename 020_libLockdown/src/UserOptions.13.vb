@@ -412,16 +412,18 @@ Partial Public Class UserOptions
         End Set
     End Property
     ''' <summary>
-    ''' Read-only, with no setter. This class offers no way to save this key, and with no stored
-    ''' value it reads as 19. A ControlName passed here is still recorded in ControlHash.
+    ''' With no stored value it reads as 19. A ControlName passed here is still recorded in ControlHash.
     ''' </summary>
-    Public ReadOnly Property TALSALIAPhoneProviderID(Optional ByVal ControlName As String = "") As Integer
+    Public Property TALSALIAPhoneProviderID(Optional ByVal ControlName As String = "") As Integer
         Get
             If ControlName.Length > 0 Then
                 ControlHash.Add(ControlName, "TALSALIAPhoneProviderID")
             End If
             Return CInt(_Registry.GetSettingDB("TALSALIAPhoneProviderID", "19", Globals.GlobalSettings.Database, True, False))
         End Get
+		Set(ByVal Value As Integer)
+			_Registry.SaveSettingDB("TALSALIAPhoneProviderID", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
+		End Set
     End Property
 
 End Class

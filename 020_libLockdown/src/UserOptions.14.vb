@@ -12,15 +12,6 @@ Imports <xmlns:ns="http://www.bop.gov/phonetopup/fileformats.xsd">
 
 Partial Public Class UserOptions
 
-	''' <summary>
-	''' Write-only, so this setting has no getter and never gets an entry in ControlHash, unlike the
-	''' others. It is saved with the same site, station and user arguments as every other option.
-	''' </summary>
-	WriteOnly Property TALSALIAPhoneProviderID(Optional ByVal ControlName As String = "") As Integer
-		Set(ByVal Value As Integer)
-			_Registry.SaveSettingDB("TALSALIAPhoneProviderID", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database)
-		End Set
-	End Property
 	Property ComAppPhoneProviderID(Optional ByVal ControlName As String = "") As Integer
 		Get
 			' Registration runs before the database read, so a duplicate control name throws
@@ -29,22 +20,22 @@ Partial Public Class UserOptions
 			If ControlName.Length > 0 Then ControlHash.Add(ControlName, "ComAppPhoneProviderID")
 			' Defaults are given as text, the same form the setter stores. Each provider ID has
 			' its own default value.
-			Return _Registry.GetSettingDB("ComAppPhoneProviderID", "20", db:=GlobalSettings.Database)
+			Return _Registry.GetSettingDB("ComAppPhoneProviderID", "20", Database:=GlobalSettings.Database)
 		End Get
 		Set(ByVal Value As Integer)
             ' The value is stored as text, for example 20 becomes "20". The site, station and user
             ' IDs are read from GlobalSettings on every save, so those objects must be set first
             ' or the save fails with a null reference.
-            _Registry.SaveSettingDB("ComAppPhoneProviderID", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database)
+            _Registry.SaveSettingDB("ComAppPhoneProviderID", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
         End Set
 	End Property
 	Property HomeWAVPhoneProviderID(Optional ByVal ControlName As String = "") As Integer
 		Get
 			If ControlName.Length > 0 Then ControlHash.Add(ControlName, "HomeWAVPhoneProviderID")
-			Return _Registry.GetSettingDB("HomeWAVPhoneProviderID", "21", db:=GlobalSettings.Database)
+			Return _Registry.GetSettingDB("HomeWAVPhoneProviderID", "21", Database:=GlobalSettings.Database)
 		End Get
 		Set(ByVal Value As Integer)
-            _Registry.SaveSettingDB("HomeWAVPhoneProviderID", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database)
+            _Registry.SaveSettingDB("HomeWAVPhoneProviderID", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
         End Set
 	End Property
 	''' <summary>
@@ -53,28 +44,28 @@ Partial Public Class UserOptions
 	Property OverridePhoneProviderID(Optional ByVal ControlName As String = "") As Integer
 		Get
 			If ControlName.Length > 0 Then ControlHash.Add(ControlName, "OverridePhoneProviderID")
-			Return _Registry.GetSettingDB("OverridePhoneProviderID", "0", db:=GlobalSettings.Database)
+			Return _Registry.GetSettingDB("OverridePhoneProviderID", "0", Database:=GlobalSettings.Database)
 		End Get
 		Set(ByVal Value As Integer)
-            _Registry.SaveSettingDB("OverridePhoneProviderID", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database)
+            _Registry.SaveSettingDB("OverridePhoneProviderID", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
         End Set
 	End Property
 	Property CSGPhoneProviderID(Optional ByVal ControlName As String = "") As Integer
 		Get
 			If ControlName.Length > 0 Then ControlHash.Add(ControlName, "CSGPhoneProviderID")
-			Return _Registry.GetSettingDB("CSGPhoneProviderID", "22", db:=GlobalSettings.Database)
+			Return _Registry.GetSettingDB("CSGPhoneProviderID", "22", Database:=GlobalSettings.Database)
 		End Get
 		Set(ByVal Value As Integer)
-            _Registry.SaveSettingDB("CSGPhoneProviderID", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database)
+            _Registry.SaveSettingDB("CSGPhoneProviderID", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
         End Set
 	End Property
 	Property SyvedexPhoneProviderID(Optional ByVal ControlName As String = "") As Integer
 		Get
 			If ControlName.Length > 0 Then ControlHash.Add(ControlName, "SyvedexPhoneProviderID")
-			Return _Registry.GetSettingDB("SyvedexPhoneProviderID", "23", db:=GlobalSettings.Database)
+			Return _Registry.GetSettingDB("SyvedexPhoneProviderID", "23", Database:=GlobalSettings.Database)
 		End Get
 		Set(ByVal Value As Integer)
-			_Registry.SaveSettingDB("SyvedexPhoneProviderID", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database)
+			_Registry.SaveSettingDB("SyvedexPhoneProviderID", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
 		End Set
 	End Property
 	Property EdovoPhoneProviderID(Optional ByVal Controlname As String = "") As Integer
@@ -82,10 +73,10 @@ Partial Public Class UserOptions
 			If Controlname.Length > 0 Then ControlHash.Add(Controlname, "EdovoPhoneProviderID")
 			' The default here is the number 24 rather than the text "24" used by the other
 			' provider IDs.
-			Return _Registry.GetSettingDB("EdovoPhoneProviderID", 24, db:=GlobalSettings.Database)
+			Return _Registry.GetSettingDB("EdovoPhoneProviderID", 24, Database:=GlobalSettings.Database)
 		End Get
 		Set(ByVal value As Integer)
-			_Registry.SaveSettingDB("EdovoPhoneProviderID", value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database)
+			_Registry.SaveSettingDB("EdovoPhoneProviderID", value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
 		End Set
 	End Property
 	''' <summary>
@@ -95,46 +86,46 @@ Partial Public Class UserOptions
 	Property KioskPhoneDepositFee(Optional ByVal ControlName As String = "") As Integer
 		Get
 			If ControlName.Length > 0 Then ControlHash.Add(ControlName, "KioskPhoneDepositFee")
-			Return _Registry.GetSettingDB("KioskPhoneDepositFee", "0", db:=GlobalSettings.Database)
+			Return _Registry.GetSettingDB("KioskPhoneDepositFee", "0", Database:=GlobalSettings.Database)
 		End Get
 		Set(ByVal Value As Integer)
-			_Registry.SaveSettingDB("KioskPhoneDepositFee", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database)
+			_Registry.SaveSettingDB("KioskPhoneDepositFee", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
 		End Set
 	End Property
 	Property KioskPhoneDepositProviderFee(Optional ByVal ControlName As String = "") As Integer
 		Get
 			If ControlName.Length > 0 Then ControlHash.Add(ControlName, "KioskPhoneDepositProviderFee")
-			Return _Registry.GetSettingDB("KioskPhoneDepositProviderFee", "0", db:=GlobalSettings.Database)
+			Return _Registry.GetSettingDB("KioskPhoneDepositProviderFee", "0", Database:=GlobalSettings.Database)
 		End Get
 		Set(ByVal Value As Integer)
-			_Registry.SaveSettingDB("KioskPhoneDepositProviderFee", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database)
+			_Registry.SaveSettingDB("KioskPhoneDepositProviderFee", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
 		End Set
 	End Property
 	Property KioskPhoneDepositFund(Optional ByVal ControlName As String = "") As Integer
 		Get
 			If ControlName.Length > 0 Then ControlHash.Add(ControlName, "KioskPhoneDepositFund")
-			Return _Registry.GetSettingDB("KioskPhoneDepositFund", "0", db:=GlobalSettings.Database)
+			Return _Registry.GetSettingDB("KioskPhoneDepositFund", "0", Database:=GlobalSettings.Database)
 		End Get
 		Set(ByVal Value As Integer)
-			_Registry.SaveSettingDB("KioskPhoneDepositFund", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database)
+			_Registry.SaveSettingDB("KioskPhoneDepositFund", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
 		End Set
 	End Property
 	Property KioskPhoneDepositFeeFund(Optional ByVal ControlName As String = "") As Integer
 		Get
 			If ControlName.Length > 0 Then ControlHash.Add(ControlName, "KioskPhoneDepositFeeFund")
-			Return _Registry.GetSettingDB("KioskPhoneDepositFeeFund", "0", db:=GlobalSettings.Database)
+			Return _Registry.GetSettingDB("KioskPhoneDepositFeeFund", "0", Database:=GlobalSettings.Database)
 		End Get
 		Set(ByVal Value As Integer)
-			_Registry.SaveSettingDB("KioskPhoneDepositFeeFund", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database)
+			_Registry.SaveSettingDB("KioskPhoneDepositFeeFund", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
 		End Set
 	End Property
 	Property KioskPhoneDepositProviderFeeFund(Optional ByVal ControlName As String = "") As Integer
 		Get
 			If ControlName.Length > 0 Then ControlHash.Add(ControlName, "KioskPhoneDepositProviderFeeFund")
-			Return _Registry.GetSettingDB("KioskPhoneDepositProviderFeeFund", "0", db:=GlobalSettings.Database)
+			Return _Registry.GetSettingDB("KioskPhoneDepositProviderFeeFund", "0", Database:=GlobalSettings.Database)
 		End Get
 		Set(ByVal Value As Integer)
-			_Registry.SaveSettingDB("KioskPhoneDepositProviderFeeFund", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database)
+			_Registry.SaveSettingDB("KioskPhoneDepositProviderFeeFund", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
 		End Set
 	End Property
 
@@ -143,19 +134,19 @@ Partial Public Class UserOptions
 			If ControlName.Length > 0 Then ControlHash.Add(ControlName, "ReopenPromptEnabled")
 			' Boolean.ToString writes "True" or "False", the same spelling as these text defaults,
 			' so saved and default values share one format.
-			Return _Registry.GetSettingDB("ReopenPromptEnabled", "True", db:=GlobalSettings.Database)
+			Return _Registry.GetSettingDB("ReopenPromptEnabled", "True", Database:=GlobalSettings.Database)
 		End Get
 		Set(ByVal Value As Boolean)
-			_Registry.SaveSettingDB("ReopenPromptEnabled", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database)
+			_Registry.SaveSettingDB("ReopenPromptEnabled", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
 		End Set
 	End Property
 	Property EnableEntityHistory(Optional ByVal ControlName As String = "") As Boolean
 		Get
 			If ControlName.Length > 0 Then ControlHash.Add(ControlName, "EnableEntityHistory")
-			Return _Registry.GetSettingDB("EnableEntityHistory", "True", db:=GlobalSettings.Database)
+			Return _Registry.GetSettingDB("EnableEntityHistory", "True", Database:=GlobalSettings.Database)
 		End Get
 		Set(ByVal Value As Boolean)
-			_Registry.SaveSettingDB("EnableEntityHistory", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database)
+			_Registry.SaveSettingDB("EnableEntityHistory", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
 		End Set
 	End Property
 
@@ -165,12 +156,12 @@ Partial Public Class UserOptions
 	Property NoFeeATMFundID(Optional ByVal ControlName As String = "") As Integer
 		Get
 			If ControlName.Length > 0 Then ControlHash.Add(ControlName, "NoFeeATMFundID")
-			' From here on, the database is passed by position rather than as db:=. The setters
+			' From here on, the database is passed by position rather than as Database:=. The setters
 			' still name it.
 			Return _Registry.GetSettingDB("NoFeeATMFundID", "0", GlobalSettings.Database)
 		End Get
 		Set(ByVal Value As Integer)
-			_Registry.SaveSettingDB("NoFeeATMFundID", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database)
+			_Registry.SaveSettingDB("NoFeeATMFundID", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
 		End Set
 	End Property
 
@@ -180,7 +171,7 @@ Partial Public Class UserOptions
 			Return _Registry.GetSettingDB("NoFeeATMFundID2", "0", GlobalSettings.Database)
 		End Get
 		Set(ByVal Value As Integer)
-			_Registry.SaveSettingDB("NoFeeATMFundID2", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database)
+			_Registry.SaveSettingDB("NoFeeATMFundID2", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
 		End Set
 	End Property
 
@@ -190,7 +181,7 @@ Partial Public Class UserOptions
 			Return _Registry.GetSettingDB("SiteInvoiceReference", "0", GlobalSettings.Database)
 		End Get
 		Set(ByVal Value As Integer)
-			_Registry.SaveSettingDB("SiteInvoiceReference", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database)
+			_Registry.SaveSettingDB("SiteInvoiceReference", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
 		End Set
 	End Property
 	Property Commissary1InvoiceReference(Optional ByVal ControlName As String = "") As Integer
@@ -199,7 +190,7 @@ Partial Public Class UserOptions
 			Return _Registry.GetSettingDB("Commissary1InvoiceReference", "0", GlobalSettings.Database)
 		End Get
 		Set(ByVal Value As Integer)
-			_Registry.SaveSettingDB("Commissary1InvoiceReference", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database)
+			_Registry.SaveSettingDB("Commissary1InvoiceReference", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
 		End Set
 	End Property
 
@@ -209,7 +200,7 @@ Partial Public Class UserOptions
 			Return _Registry.GetSettingDB("WorkReleaseFeeFundID", "0", GlobalSettings.Database)
 		End Get
 		Set(ByVal Value As Integer)
-			_Registry.SaveSettingDB("WorkReleaseFeeFundID", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database)
+			_Registry.SaveSettingDB("WorkReleaseFeeFundID", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
 		End Set
 	End Property
 
@@ -224,7 +215,7 @@ Partial Public Class UserOptions
 		End Get
 		Set(ByVal Value As Boolean)
             ' This matches the False passed in the getter above.
-            _Registry.SaveSettingDB("WorkReleasePayDebtDefault", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database, UseGlobalReg:=False)
+            _Registry.SaveSettingDB("WorkReleasePayDebtDefault", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database, UseGlobalReg:=False)
         End Set
 	End Property
 
@@ -234,7 +225,7 @@ Partial Public Class UserOptions
 			Return _Registry.GetSettingDB("WorkReleaseDeductionsEnabled", "False", GlobalSettings.Database, False)
 		End Get
 		Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("WorkReleaseDeductionsEnabled", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database, UseGlobalReg:=False)
+            _Registry.SaveSettingDB("WorkReleaseDeductionsEnabled", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database, UseGlobalReg:=False)
         End Set
 	End Property
 
@@ -244,7 +235,7 @@ Partial Public Class UserOptions
 			Return _Registry.GetSettingDB("WorkReleaseSimplePaychecksEnabled", "False", GlobalSettings.Database, False)
 		End Get
 		Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("WorkReleaseSimplePaychecksEnabled", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database, UseGlobalReg:=False)
+            _Registry.SaveSettingDB("WorkReleaseSimplePaychecksEnabled", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database, UseGlobalReg:=False)
         End Set
 	End Property
 
@@ -255,7 +246,7 @@ Partial Public Class UserOptions
 			Return _Registry.GetSettingDB("UploadBankingFee1", True, GlobalSettings.Database)
 		End Get
 		Set(ByVal Value As Boolean)
-			_Registry.SaveSettingDB("UploadBankingFee1", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database)
+			_Registry.SaveSettingDB("UploadBankingFee1", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
 		End Set
 	End Property
 
@@ -266,7 +257,7 @@ Partial Public Class UserOptions
 			Return _Registry.GetSettingDB("ATMDisplayAdmitKitDebt", False, GlobalSettings.Database)
 		End Get
 		Set(ByVal Value As Boolean)
-			_Registry.SaveSettingDB("ATMDisplayAdmitKitDebt", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database)
+			_Registry.SaveSettingDB("ATMDisplayAdmitKitDebt", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
 		End Set
 	End Property
 
@@ -276,7 +267,7 @@ Partial Public Class UserOptions
 			Return _Registry.GetSettingDB("UploadCommissionFees", False, GlobalSettings.Database)
 		End Get
 		Set(ByVal Value As Boolean)
-			_Registry.SaveSettingDB("UploadCommissionFees", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database)
+			_Registry.SaveSettingDB("UploadCommissionFees", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
 		End Set
 	End Property
 	Property DRABEVOFlatFilePurchaseExportEnabled(Optional ByVal ControlName As String = "") As Boolean
@@ -285,7 +276,7 @@ Partial Public Class UserOptions
 			Return _Registry.GetSettingDB("DRABEVOFlatFilePurchaseExportEnabled", False, GlobalSettings.Database)
 		End Get
 		Set(ByVal Value As Boolean)
-			_Registry.SaveSettingDB("DRABEVOFlatFilePurchaseExportEnabled", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database)
+			_Registry.SaveSettingDB("DRABEVOFlatFilePurchaseExportEnabled", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
 		End Set
 	End Property
     Property CalrevelMediaSalesPurchaseExportEnabled(Optional ByVal ControlName As String = "") As Boolean
@@ -294,7 +285,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("CalrevelMediaSalesPurchaseExportEnabled", False, GlobalSettings.Database)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("CalrevelMediaSalesPurchaseExportEnabled", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database)
+            _Registry.SaveSettingDB("CalrevelMediaSalesPurchaseExportEnabled", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
         End Set
     End Property
 
@@ -310,7 +301,7 @@ Partial Public Class UserOptions
         Set(ByVal Value As String)
             ' Value.ToString is called on the incoming string, so assigning Nothing throws. Assign
             ' "" to clear the option. The same applies to every String option below.
-            _Registry.SaveSettingDB("QuanerenErrorEmail", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database)
+            _Registry.SaveSettingDB("QuanerenErrorEmail", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
         End Set
     End Property
 
@@ -320,7 +311,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("Commissary1CustomerCode", "", GlobalSettings.Database)
         End Get
         Set(ByVal Value As String)
-            _Registry.SaveSettingDB("Commissary1CustomerCode", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database)
+            _Registry.SaveSettingDB("Commissary1CustomerCode", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
         End Set
     End Property
 
@@ -330,7 +321,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("QuanerenTicketFilter", "", GlobalSettings.Database)
         End Get
         Set(ByVal Value As String)
-            _Registry.SaveSettingDB("QuanerenTicketFilter", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database)
+            _Registry.SaveSettingDB("QuanerenTicketFilter", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
         End Set
     End Property
 
@@ -340,7 +331,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("QuanerenTVFilter", "", GlobalSettings.Database)
         End Get
         Set(ByVal Value As String)
-            _Registry.SaveSettingDB("QuanerenTVFilter", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database)
+            _Registry.SaveSettingDB("QuanerenTVFilter", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
         End Set
     End Property
 
@@ -350,7 +341,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("QuanerenGenMerchFilter", "", GlobalSettings.Database)
         End Get
         Set(ByVal Value As String)
-            _Registry.SaveSettingDB("QuanerenGenMerchFilter", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database)
+            _Registry.SaveSettingDB("QuanerenGenMerchFilter", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
         End Set
     End Property
 
@@ -360,7 +351,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("QuanerenCableFilter", "", GlobalSettings.Database)
         End Get
         Set(ByVal Value As String)
-            _Registry.SaveSettingDB("QuanerenCableFilter", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, db:=GlobalSettings.Database)
+            _Registry.SaveSettingDB("QuanerenCableFilter", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
         End Set
     End Property
 

@@ -174,7 +174,7 @@ Partial Public Class UserOptions
         End Get
         Set(ByVal Value As String)
             'encrypt it
-            Dim tmpVal As String = clDatabase.Encryption.Encrypt(Value, "naclftw!!")
+            Dim tmpVal As String = libLockdown.Encryption.Encrypt(Value, "naclftw!!")
             _Registry.SaveSettingDB("AutomaticDriveMappingPassword", tmpVal, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, _
             GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
         End Set
@@ -261,7 +261,7 @@ Partial Public Class UserOptions
         End Get
         Set(ByVal Value As String)
             'encrypt it
-            Dim tmpVal As String = clDatabase.Encryption.Encrypt(Value, "naclftw!!")
+            Dim tmpVal As String = libLockdown.Encryption.Encrypt(Value, "naclftw!!")
             _Registry.SaveSettingDB("SelvinixInterfacePassword", tmpVal, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, _
             GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
         End Set
@@ -332,7 +332,7 @@ Partial Public Class UserOptions
         End Get
         Set(ByVal Value As String)
             'encrypt it
-            Dim tmpVal As String = clDatabase.Encryption.Encrypt(Value, "naclftw!!")
+            Dim tmpVal As String = libLockdown.Encryption.Encrypt(Value, "naclftw!!")
             _Registry.SaveSettingDB("SelvinixPhoneInterfacePassword", tmpVal, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, _
             GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
         End Set
@@ -429,7 +429,7 @@ Partial Public Class UserOptions
         End Get
         Set(ByVal Value As String)
             'encrypt it
-            Dim tmpVal As String = clDatabase.Encryption.Encrypt(Value, "naclftw!!")
+            Dim tmpVal As String = libLockdown.Encryption.Encrypt(Value, "naclftw!!")
             _Registry.SaveSettingDB("DSIEvolutionInterfacePassword", tmpVal, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, _
             GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
         End Set
@@ -498,7 +498,7 @@ Partial Public Class UserOptions
         End Get
         Set(ByVal Value As String)
             'encrypt it
-            Dim tmpVal As String = clDatabase.Encryption.Encrypt(Value, "naclftw!!")
+            Dim tmpVal As String = libLockdown.Encryption.Encrypt(Value, "naclftw!!")
             _Registry.SaveSettingDB("OSSIDirectInterfacePassword", tmpVal, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, _
             GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
         End Set

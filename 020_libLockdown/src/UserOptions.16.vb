@@ -69,7 +69,6 @@ Partial Public Class UserOptions
         End Set
     End Property
 
-    Private Property _SelvinixNoPhoneRestrictionID As String
     Public Property SelvinixNoPhoneRestrictionID(Optional ByVal ControlName As String = "") As Integer
         Get
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, _SelvinixNoPhoneRestrictionID)
@@ -80,7 +79,6 @@ Partial Public Class UserOptions
         End Set
     End Property
 
-    Private Property _SelvinixNoVisitationRestrictionID As String
     Public Property SelvinixNoVisitationRestrictionID(Optional ByVal ControlName As String = "") As Integer
         Get
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, _SelvinixNoVisitationRestrictionID)
@@ -281,7 +279,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("DSIUseRBExcludeField", "False", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("DSIUseRBExcludeField", Value.ToString, Registry.Priority.SERVER, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("DSIUseRBExcludeField", Value.ToString, Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -291,7 +289,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("DSIOMSUseRBExcludeField", "False", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("DSIOMSUseRBExcludeField", Value.ToString, Registry.Priority.SERVER, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("DSIOMSUseRBExcludeField", Value.ToString, Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -301,7 +299,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("DSIOMSPrependUserSpace", "False", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("DSIOMSPrependUserSpace", Value.ToString, Registry.Priority.SERVER, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("DSIOMSPrependUserSpace", Value.ToString, Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -311,7 +309,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("DSIOMSUserSpace", "EVOOMS", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As String)
-            _Registry.SaveSettingDB("DSIOMSUserSpace", Value, Registry.Priority.SERVER, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("DSIOMSUserSpace", Value, Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -321,7 +319,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("DSIOMSIgnoreTempReleases", "False", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("DSIOMSIgnoreTempReleases", Value.ToString, Registry.Priority.SERVER, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("DSIOMSIgnoreTempReleases", Value.ToString, Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -331,7 +329,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("DSIRBExcludeLevel", "6", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Integer)
-            _Registry.SaveSettingDB("DSIRBExcludeLevel", Value.ToString, Registry.Priority.SERVER, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("DSIRBExcludeLevel", Value.ToString, Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 

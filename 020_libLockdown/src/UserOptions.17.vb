@@ -3,11 +3,6 @@ Partial Public Class UserOptions
 
     'DB Settings Start Here
 
-    Public WriteOnly Property DSIRBExcludeLevel(Optional ByVal ControlName As String = "") As Int32
-        Set(value As Integer)
-            Me._Registry.SaveSettingDB("DSIRBExcludeLevel", value.ToString(), clDatabase.Registry.Priority.Forced, GlobalSettings.Database, True, "")
-        End Set
-    End Property
 
     Public Property DSIImportStation(Optional ByVal ControlName As String = "") As Boolean
         Get

@@ -429,14 +429,14 @@ Partial Public Class UserOptions
                                     GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
         End Set
     End Property
-    ''' <summary>
-    ''' There is no setter, so this fund ID can be changed only through the settings store itself.
-    ''' </summary>
-    Public ReadOnly Property SecondBondFeeFundID(Optional ByVal ControlName As String = "") As Integer
+    Public Property SecondBondFeeFundID(Optional ByVal ControlName As String = "") As Integer
         Get
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, "SecondBondFeeFundID")
             Return CInt(_Registry.GetSettingDB("SecondBondFeeFundID", "0", GlobalSettings.Database, True, False))
         End Get
+    Set(ByVal Value As Integer)
+      _Registry.SaveSettingDB("SecondBondFeeFundID", Value.ToString, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, True, Globals.GlobalSettings.Database, True, "")
+    End Set
     End Property
 
 #End Region

@@ -1,13 +1,5 @@
 Partial Public Class UserOptions
 
-  ''' <summary>
-  ''' Write-only. There is no getter in this class, and ControlName is ignored.
-  ''' </summary>
-  Public WriteOnly Property SecondBondFeeFundID(Optional ByVal ControlName As String = "") As Integer
-    Set(ByVal Value As Integer)
-      _Registry.SaveSettingDB("SecondBondFeeFundID", Value.ToString, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, True, Globals.GlobalSettings.Database, True, "")
-    End Set
-  End Property
 
   ''' <summary>
   ''' As in every getter here, the control is recorded before the registry read. If GetSettingDB
@@ -361,11 +353,17 @@ Partial Public Class UserOptions
   ''' <summary>
   ''' Read-only in this class, which never writes this key.
   ''' </summary>
-  Public ReadOnly Property RemoveSSNDoBFromPerDiemReport(Optional ByVal ControlName As String = "") As Boolean
+  Public Property RemoveSSNDoBFromPerDiemReport(Optional ByVal ControlName As String = "") As Boolean
     Get
       If ControlName.Length > 0 Then ControlHash.Add(ControlName, "RemoveSSNDoBFromPerDiemReport")
       Return CBool(_Registry.GetSettingDB("RemoveSSNDoBFromPerDiemReport", "False", Globals.GlobalSettings.Database, True, False))
     End Get
+    Set(ByVal Value As Boolean)
+      _Registry.SaveSettingDB( _
+          SettingName:="RemoveSSNDoBFromPerDiemReport", SettingValue:=Value.ToString, _
+          SiteID:=GlobalSettings.Site.SiteID, StationID:=GlobalSettings.Station.StationID, UserID:=GlobalSettings.CurrentUser.UserID, ClientSetting:=True, _
+          Database:=GlobalSettings.Database)
+    End Set
   End Property
 
 End Class

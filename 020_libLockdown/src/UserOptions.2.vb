@@ -16,7 +16,7 @@ Partial Public Class UserOptions
 
         End Get
         Set(Value As Boolean)
-            _Registry.SaveSettingDB("RequirePayrollBeforeRelease", Value.ToString, clDatabase.Registry.Priority.Machine, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("RequirePayrollBeforeRelease", Value.ToString, clDatabase.Registry.Priority.Station, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -26,7 +26,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("AllowOffsiteQtyTracking", "False", GlobalSettings.Database, True, False)
         End Get
         Set(Value As Boolean)
-            _Registry.SaveSettingDB("AllowOffsiteQtyTracking", Value.ToString, clDatabase.Registry.Priority.Machine, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("AllowOffsiteQtyTracking", Value.ToString, clDatabase.Registry.Priority.Station, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -36,7 +36,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("UsePrintingLock", "False", GlobalSettings.Database, True, False)
         End Get
         Set(Value As Boolean)
-            _Registry.SaveSettingDB("UsePrintingLock", Value.ToString, clDatabase.Registry.Priority.Machine, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("UsePrintingLock", Value.ToString, clDatabase.Registry.Priority.Station, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -46,7 +46,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("PrintingLogging", "False", GlobalSettings.Database, True, False)
         End Get
         Set(Value As Boolean)
-            _Registry.SaveSettingDB("PrintingLogging", Value.ToString, clDatabase.Registry.Priority.Machine, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("PrintingLogging", Value.ToString, clDatabase.Registry.Priority.Station, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -61,7 +61,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("PrintingLock", "", GlobalSettings.Database, False, True)
         End Get
         Set(Value As String)
-            _Registry.SaveSettingDB("PrintingLock", Value.ToString, clDatabase.Registry.Priority.Machine, GlobalSettings.Database, False, "", True)
+            _Registry.SaveSettingDB("PrintingLock", Value.ToString, clDatabase.Registry.Priority.Station, GlobalSettings.Database, False, "", True)
         End Set
     End Property
 
@@ -75,7 +75,7 @@ Partial Public Class UserOptions
             ' Math.Floor drops fractions of a millisecond, so 2.5 seconds saves as 2500 and 1.9 ms
             ' saves as 1. Both the setter and the getter use milliseconds, and changing the unit
             ' on only one side would scale the delay.
-            _Registry.SaveSettingDB("PrintingLockDelay", Math.Floor(Value.TotalMilliseconds), clDatabase.Registry.Priority.Machine, GlobalSettings.Database, False, "", True)
+            _Registry.SaveSettingDB("PrintingLockDelay", Math.Floor(Value.TotalMilliseconds), clDatabase.Registry.Priority.Station, GlobalSettings.Database, False, "", True)
         End Set
     End Property
 
@@ -87,7 +87,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("InvoiceResidentListFilter", "", GlobalSettings.Database, False, False)
         End Get
         Set(Value As String)
-            _Registry.SaveSettingDB("InvoiceResidentListFilter", Value.ToString, clDatabase.Registry.Priority.Machine, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("InvoiceResidentListFilter", Value.ToString, clDatabase.Registry.Priority.Station, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -97,9 +97,9 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("GiftCardTransactionsDepositorInfoEnabled", "True", GlobalSettings.Database, True, False)
         End Get
         Set(Value As Boolean)
-            ' This is the only setting in this class saved with Priority.Default instead of
-            ' Priority.Machine. It is also one of the few Boolean settings that default to True.
-            _Registry.SaveSettingDB("GiftCardTransactionsDepositorInfoEnabled", Value.ToString, clDatabase.Registry.Priority.Default, GlobalSettings.Database, True, "")
+            ' This is the only setting in this class saved with Priority.Global instead of
+            ' Priority.Station. It is also one of the few Boolean settings that default to True.
+            _Registry.SaveSettingDB("GiftCardTransactionsDepositorInfoEnabled", Value.ToString, clDatabase.Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -109,7 +109,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("ReleaseVerbiageEnabled", "False", GlobalSettings.Database, True, False)
         End Get
         Set(Value As Boolean)
-            _Registry.SaveSettingDB("ReleaseVerbiageEnabled", Value.ToString, clDatabase.Registry.Priority.Machine, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("ReleaseVerbiageEnabled", Value.ToString, clDatabase.Registry.Priority.Station, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -119,7 +119,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("AccountForfeitureExcelExportEnabled", "False", GlobalSettings.Database, True, False)
         End Get
         Set(Value As Boolean)
-            _Registry.SaveSettingDB("AccountForfeitureExcelExportEnabled", Value.ToString, clDatabase.Registry.Priority.Machine, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("AccountForfeitureExcelExportEnabled", Value.ToString, clDatabase.Registry.Priority.Station, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -131,7 +131,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("ReleaseVerbiage", "I understand and agree that I have received my funds on a Prepaid Debit Card and have also received the Cardholder Agreement containing the terms of use for the Prepaid Debit Card. I understand that use of this Card constitutes acceptance of all the terms and conditions set forth in the Cardholder Agreement and that I can immediately remove my funds from the Prepaid Debit Card without charge as written in the Cardholder Agreement.", GlobalSettings.Database, False, False)
         End Get
         Set(Value As String)
-            _Registry.SaveSettingDB("ReleaseVerbiage", Value.ToString, clDatabase.Registry.Priority.Machine, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("ReleaseVerbiage", Value.ToString, clDatabase.Registry.Priority.Station, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -143,7 +143,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("CaldenexReleaseVerbiage", "I hereby authorize and request the return of my funds on the Caldenex Prestige Prepaid Mastercard and confirm receipt of the Cardholder Agreement.  I understand the Card is active and there may be fees associated with the use of the Card. Those fees are listed in the Cardholder Agreement. I further understand that I may choose not to use the card and can request a check be mailed to me in accordance with the terms set forth in the Cardholder Agreement." & vbCrLf & vbCrLf & "There is no purchase price for the prepaid Card. This Card is active and ready for use.  No fee was charged for activating the Card. By accepting and using this card, I acknowledge that I authorized and requested the return of my funds on this Caldenex Prestige Prepaid Mastercard. I further understand that I may choose not to use the card and can request a check be mailed to me in accordance with the terms set forth in this Cardholder Agreement.", GlobalSettings.Database, False, False)
         End Get
         Set(Value As String)
-            _Registry.SaveSettingDB("CaldenexReleaseVerbiage", Value.ToString, clDatabase.Registry.Priority.Machine, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("CaldenexReleaseVerbiage", Value.ToString, clDatabase.Registry.Priority.Station, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -179,7 +179,7 @@ Partial Public Class UserOptions
             Value = (From item In Value
              Order By item.Key
              Select item).ToDictionary(Function(item) item.Key, Function(item) item.Value)
-            _Registry.SaveSettingDB("BondMappings", ConvertDictionaryToString(Value), clDatabase.Registry.Priority.Machine, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("BondMappings", ConvertDictionaryToString(Value), clDatabase.Registry.Priority.Station, GlobalSettings.Database, True, "")
         End Set
     End Property
     ''' <summary>
@@ -192,7 +192,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("CustomBillingReceiptEnabled", "False", GlobalSettings.Database, True, False)
         End Get
         Set(Value As Boolean)
-            _Registry.SaveSettingDB("CustomBillingReceiptEnabled", Value.ToString, clDatabase.Registry.Priority.Machine, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("CustomBillingReceiptEnabled", Value.ToString, clDatabase.Registry.Priority.Station, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -202,7 +202,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("CustomBillingReceiptSignatureLine1", "Sign:", GlobalSettings.Database, True, False)
         End Get
         Set(Value As String)
-            _Registry.SaveSettingDB("CustomBillingReceiptSignatureLine1", Value.ToString, clDatabase.Registry.Priority.Machine, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("CustomBillingReceiptSignatureLine1", Value.ToString, clDatabase.Registry.Priority.Station, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -212,7 +212,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("CustomBillingReceiptSignatureLine2", "", GlobalSettings.Database, True, False)
         End Get
         Set(Value As String)
-            _Registry.SaveSettingDB("CustomBillingReceiptSignatureLine2", Value.ToString, clDatabase.Registry.Priority.Machine, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("CustomBillingReceiptSignatureLine2", Value.ToString, clDatabase.Registry.Priority.Station, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -222,7 +222,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("CustomBillingReceiptSignatureLine3", "", GlobalSettings.Database, True, False)
         End Get
         Set(Value As String)
-            _Registry.SaveSettingDB("CustomBillingReceiptSignatureLine3", Value.ToString, clDatabase.Registry.Priority.Machine, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("CustomBillingReceiptSignatureLine3", Value.ToString, clDatabase.Registry.Priority.Station, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -232,7 +232,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("CustomBillingReceiptSignatureVerbiage", "", GlobalSettings.Database, True, False)
         End Get
         Set(Value As String)
-            _Registry.SaveSettingDB("CustomBillingReceiptSignatureVerbiage", Value.ToString, clDatabase.Registry.Priority.Machine, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("CustomBillingReceiptSignatureVerbiage", Value.ToString, clDatabase.Registry.Priority.Station, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -244,7 +244,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("TFGenericBillingEnabled", "False", GlobalSettings.Database, False, False)
         End Get
         Set(ByVal value As Boolean)
-            _Registry.SaveSettingDB("TFGenericBillingEnabled", value.ToString, clDatabase.Registry.Priority.Machine, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("TFGenericBillingEnabled", value.ToString, clDatabase.Registry.Priority.Station, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -254,7 +254,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("TFGenericBillingTemplatePath", "", GlobalSettings.Database, False, False)
         End Get
         Set(Value As String)
-            _Registry.SaveSettingDB("TFGenericBillingTemplatePath", Value.ToString, clDatabase.Registry.Priority.Machine, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("TFGenericBillingTemplatePath", Value.ToString, clDatabase.Registry.Priority.Station, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -264,7 +264,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("TFGenericBillingDBUserName", "", GlobalSettings.Database, False, False)
         End Get
         Set(ByVal value As String)
-            _Registry.SaveSettingDB("TFGenericBillingDBUserName", value.ToString, clDatabase.Registry.Priority.Machine, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("TFGenericBillingDBUserName", value.ToString, clDatabase.Registry.Priority.Station, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -274,7 +274,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("TFGenericBillingDBPassword", "", GlobalSettings.Database, False, False)
         End Get
         Set(ByVal value As String)
-            _Registry.SaveSettingDB("TFGenericBillingDBPassword", value.ToString, clDatabase.Registry.Priority.Machine, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("TFGenericBillingDBPassword", value.ToString, clDatabase.Registry.Priority.Station, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -284,7 +284,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("GenericLANDAVELTemplatePath", "", GlobalSettings.Database, False, False)
         End Get
         Set(Value As String)
-            _Registry.SaveSettingDB("GenericLANDAVELTemplatePath", Value.ToString, clDatabase.Registry.Priority.Machine, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("GenericLANDAVELTemplatePath", Value.ToString, clDatabase.Registry.Priority.Station, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -299,7 +299,7 @@ Partial Public Class UserOptions
         Set(Value As Date)
             ' Value.ToString uses the current culture, so the text saved here must match the
             ' format the getter converts back from.
-            _Registry.SaveSettingDB("GenericJMSWSLastImport", Value.ToString, clDatabase.Registry.Priority.Machine, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("GenericJMSWSLastImport", Value.ToString, clDatabase.Registry.Priority.Station, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -310,7 +310,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("GenericJMSWSLastFailure", CStr(New Date(1900, 1, 1)), GlobalSettings.Database, False, False)
         End Get
         Set(Value As Date)
-            _Registry.SaveSettingDB("GenericJMSWSLastFailure", Value.ToString, clDatabase.Registry.Priority.Machine, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("GenericJMSWSLastFailure", Value.ToString, clDatabase.Registry.Priority.Station, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -327,7 +327,7 @@ Partial Public Class UserOptions
             ' The "D" format saves the enum's numeric value rather than its member name, which
             ' lets the getter's CType turn the stored text back into the enum. The default "0" is
             ' the member whose value is 0.
-            _Registry.SaveSettingDB("DefaultAutoTransProcessingMethod", value.ToString("D"), clDatabase.Registry.Priority.Machine, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("DefaultAutoTransProcessingMethod", value.ToString("D"), clDatabase.Registry.Priority.Station, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -337,7 +337,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("BasicRestrictionExportEnabled", "False", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("BasicRestrictionExportEnabled", Value.ToString, clDatabase.Registry.Priority.Machine, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("BasicRestrictionExportEnabled", Value.ToString, clDatabase.Registry.Priority.Station, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -347,7 +347,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("InfinityDebitResidentEnabled", "False", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("InfinityDebitResidentEnabled", Value.ToString, clDatabase.Registry.Priority.Machine, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("InfinityDebitResidentEnabled", Value.ToString, clDatabase.Registry.Priority.Station, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -358,7 +358,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("ExtraFieldsAgingDebtReportEnabled", "False", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("ExtraFieldsAgingDebtReportEnabled", Value.ToString, clDatabase.Registry.Priority.Machine, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("ExtraFieldsAgingDebtReportEnabled", Value.ToString, clDatabase.Registry.Priority.Station, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -368,7 +368,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("LOFTSUseFacilityCode", "False", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("LOFTSUseFacilityCode", Value.ToString, clDatabase.Registry.Priority.Machine, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("LOFTSUseFacilityCode", Value.ToString, clDatabase.Registry.Priority.Station, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -378,7 +378,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("BasicRestrictionExportLOFTS", "False", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("BasicRestrictionExportLOFTS", Value.ToString, clDatabase.Registry.Priority.Machine, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("BasicRestrictionExportLOFTS", Value.ToString, clDatabase.Registry.Priority.Station, GlobalSettings.Database, True, "")
         End Set
     End Property
 

@@ -3,18 +3,6 @@ Imports System.ComponentModel
 Partial Public Class UserOptions
 
 #Region "Report Options"
-  ''' <summary>
-  ''' Write-only: this class offers no getter for this setting. The value is saved as "True" or
-  ''' "False" against the current site, station and user.
-  ''' </summary>
-  Public WriteOnly Property RemoveSSNDoBFromPerDiemReport(Optional ByVal ControlName As String = "") As Boolean
-    Set(ByVal Value As Boolean)
-      _Registry.SaveSettingDB( _
-          SettingName:="RemoveSSNDoBFromPerDiemReport", SettingValue:=Value.ToString, _
-          SiteID:=GlobalSettings.Site.SiteID, StationID:=GlobalSettings.Station.StationID, UserID:=GlobalSettings.CurrentUser.UserID, ClientSetting:=True, _
-          Database:=GlobalSettings.Database)
-    End Set
-  End Property
 #End Region
 
 #Region "Bond Template"
@@ -42,10 +30,10 @@ Partial Public Class UserOptions
       ' case only the path text is saved.
       If (Not String.IsNullOrWhiteSpace(Value)) AndAlso IO.File.Exists(Value) AndAlso (Not (GlobalSettings.StationConfig.AllowSharedFolders)) Then
         ' Read the priority before the save below runs, so it reflects the priority the path had
-        ' before this change. When none has been recorded (Priority.Null), the shared document is
+        ' before this change. When none has been recorded (Priority.NoneAssigned), the shared document is
         ' updated with priority 500 instead.
         Dim PreviousPriority As clDatabase.Registry.Priority = BondTemplatePriority()
-        SharedDocument.Update(Value, SharedDocument.GenericTemplateFileNames.BondTemplate, SharedDocument.FileTypes.GenericTemplate, If(PreviousPriority = clDatabase.Registry.Priority.Null, CType(500, clDatabase.Registry.Priority), PreviousPriority)) 'Update the SharedDocument by reading from Value
+        SharedDocument.Update(Value, SharedDocument.GenericTemplateFileNames.BondTemplate, SharedDocument.FileTypes.GenericTemplate, If(PreviousPriority = clDatabase.Registry.Priority.NoneAssigned, CType(500, clDatabase.Registry.Priority), PreviousPriority)) 'Update the SharedDocument by reading from Value
       End If
 
       ' This save happens whether or not the shared document was updated above. A blank path is
@@ -552,16 +540,5 @@ Partial Public Class UserOptions
     End Set
   End Property
 
-  ''' <summary>
-  ''' Read-only: this class gives no way to save IndigentDays.
-  ''' </summary>
-  Public ReadOnly Property IndigentDays(Optional ByVal ControlName As String = "") As Integer
-    Get
-      If ControlName.Length > 0 Then ControlHash.Add(ControlName, "IndigentDays")
-
-      ' "30" is passed as the default when nothing is stored. Stored text must convert with CInt.
-      Return CInt(_Registry.GetSettingDB("IndigentDays", "30", GlobalSettings.Database, True, False))
-    End Get
-  End Property
 #End Region
 End Class

@@ -16,9 +16,9 @@ Partial Public Class UserOptions
             If ControlName.Length > 0 Then
                 ControlHash.Add(ControlName, "IndigentDays")
             End If
-            ' This read goes through GlobalSettings.UserRegistry while the setter writes through
-            ' _Registry. Both use the key IndigentDays, and the two strings must stay identical.
-            Return GlobalSettings.UserRegistry.GetSettingDB("IndigentDays", "10", GlobalSettings.Database, True)
+            ' The getter and the setter both use the key IndigentDays, and the two strings must stay
+            ' identical.
+            Return _Registry.GetSettingDB("IndigentDays", "10", GlobalSettings.Database, True)
         End Get
         Set(ByVal Value As Integer)
             ' The check runs before the save, so a rejected value leaves the stored setting

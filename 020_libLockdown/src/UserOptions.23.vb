@@ -12,19 +12,6 @@ Imports System.Web.Services
 
 Partial Public Class UserOptions
 
-    ''' <summary>
-    ''' This option has only a setter, so it is never registered in ControlHash and cannot be read
-    ''' back through this class. The ControlName argument has no effect here.
-    ''' </summary>
-    Public WriteOnly Property OdysseyInterfaceEnabled(Optional ByVal ControlName As String = "") As Boolean
-        Set(Value As Boolean)
-            ' Every save carries the current site, station and user IDs, so Globals.GlobalSettings
-            ' and its Site, Station and CurrentUser must all be set before any setter runs.
-            ' Boolean.ToString stores "True" or "False", the same texts the Boolean getters pass
-            ' to GetSettingDB.
-            _Registry.SaveSettingDB("OdysseyInterfaceEnabled", Value.ToString, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, True, Globals.GlobalSettings.Database, True, "")
-        End Set
-    End Property
 
     Public Property ILEADSInterfaceEnabled(Optional ByVal ControlName As String = "") As Boolean
         Get
@@ -358,16 +345,17 @@ Partial Public Class UserOptions
 
 	End Property
 
-    ''' <summary>
-    ''' There is no setter, so this class never saves this key. The value changes only where the
-    ''' settings database is written by other means.
-    ''' </summary>
-    Public ReadOnly Property LanrerelPhotoAddress(Optional ByVal ControlName As String = "") As String
+    Public Property LanrerelPhotoAddress(Optional ByVal ControlName As String = "") As String
         Get
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, "LanrerelPhotoAddress")
             ' The value returned when the key has not been saved is the text passed here, so
             ' editing it changes what every site without a stored address sees.
             Return _Registry.GetSettingDB("LanrerelPhotoAddress", "https://mugshots.example/Mugshot_view.aspx?SSN=", Globals.GlobalSettings.Database, True, False)
         End Get
+        Set(value As String)
+            ' value.ToString() throws NullReferenceException if value is Nothing. The same happens
+            ' in the JailManagement2kFacilityID setter.
+            _Registry.SaveSettingDB("LanrerelPhotoAddress", value.ToString(), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
+        End Set
     End Property
 End Class

@@ -2,16 +2,6 @@ Partial Public Class UserOptions
 
     #Region "Registry Settings"
 
-    ''' <summary>
-    ''' Only a setter exists, so this class can never read the value back. ControlName is ignored.
-    ''' </summary>
-    Public WriteOnly Property LanrerelPhotoAddress(Optional ControlName As String = "") As String
-        Set(value As String)
-            ' value.ToString() throws NullReferenceException if value is Nothing. The same happens
-            ' in the JailManagement2kFacilityID setter.
-            _Registry.SaveSettingDB("LanrerelPhotoAddress", value.ToString(), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
-        End Set
-    End Property
 
 #End Region
 #Region "Registry Settings"
@@ -390,13 +380,16 @@ Partial Public Class UserOptions
         End Set
     End Property
 
-    Public ReadOnly Property WesternUnionResidentIOLastExport(Optional ControlName As String = "") As Date
+    Public Property WesternUnionResidentIOLastExport(Optional ControlName As String = "") As Date
         Get
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, "WesternUnionResidentIOLastExport")
             ' The default "1/1/1970" reads as the same date in both month-first and day-first
             ' cultures. Other stored dates are converted using the current culture's format.
             Return _Registry.GetSettingDB("WesternUnionResidentIOLastExport", "1/1/1970", GlobalSettings.Database, False, False)
         End Get
+        Set(Value As Date)
+            _Registry.SaveSettingDB("WesternUnionResidentIOLastExport", CStr(Value), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, False, "")
+        End Set
     End Property
 #End Region
 

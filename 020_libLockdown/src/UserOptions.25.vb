@@ -17,11 +17,6 @@ Partial Public Class UserOptions
 
 #Region " Financial "
 
-  Public WriteOnly Property TiberonInterfaceEnabled(Optional ByVal ControlName As String = "") As Boolean
-    Set(ByVal Value As Boolean)
-      _Registry.SaveSettingDB("TiberoninterfaceEnabled", Value, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, True, Globals.GlobalSettings.Database, True, "")
-    End Set
-  End Property
 
   Public Property TiburonInterfaceEnabled(Optional ByVal ControlName As String = "") As Boolean
     Set(ByVal Value As Boolean)
@@ -423,33 +418,6 @@ Partial Public Class UserOptions
     End Get
   End Property
 
-  ''' <summary>
-  ''' Read-only, but the first read with nothing stored writes a value and schedules a backup.
-  ''' </summary>
-  Public ReadOnly Property DatabaseBackupTime(Optional ByVal ControlName As String = "") As Date
-    Get
-      If ControlName.Length > 0 Then
-        ControlHash.Add(ControlName, "DBBackupTime")
-      End If
-      Dim RegistryValue As String = _Registry.GetSettingDB("DBBackupTime", "NONE", Globals.GlobalSettings.Database, True, False)
-      ' NONE marks that no value is stored. A stored text of NONE is treated the same way.
-      If RegistryValue = "NONE" Then
-        Dim NextBackup As Date = DateToday()
-        ' One day after DateToday(). A read on day D stores day D+1 and keeps whatever time of day
-        ' DateToday() carries.
-        NextBackup = NextBackup.AddDays(1)
-        RegistryValue = NextBackup.ToString
-        ' Saved before ScheduleBackup runs, so the setting already holds the new time when
-        ' scheduling starts. Later reads then skip this branch.
-        _Registry.SaveSettingDB("DBBackupTime", RegistryValue, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, True, Globals.GlobalSettings.Database, True, "")
-        ScheduleBackup()
-      End If
-      ' The String is converted to Date on return using the current culture. It was written by
-      ' NextBackup.ToString, also in the current culture, so both must match for a stored value to
-      ' convert back.
-      Return RegistryValue
-    End Get
-  End Property
 
 #End Region
 

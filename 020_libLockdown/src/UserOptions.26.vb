@@ -408,10 +408,7 @@ Partial Public Class UserOptions
         End Set
     End Property
 
-    ''' <summary>
-    ''' This property is read-only here, so the export format can't be changed through this class.
-    ''' </summary>
-    Public ReadOnly Property DefaultExportFormat(Optional ByVal ControlName As String = "") As OrderFormatEnum
+    Public Property DefaultExportFormat(Optional ByVal ControlName As String = "") As OrderFormatEnum
         Get
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, "DefaultExportFormat")
             ' The stored text is converted with CInt and then cast to the enum. Text that is not a
@@ -420,5 +417,9 @@ Partial Public Class UserOptions
             ' is 1.
             Return CType(CInt(_Registry.GetSettingDB("DefaultExportFormat", CStr(1), Globals.GlobalSettings.Database, True, False)), OrderFormatEnum)
         End Get
+        Set(ByVal Value As TFOrderIO.OrderFormatEnum)
+            ' The enum is saved as its integer text, so for example value 2 is saved as "2".
+            _Registry.SaveSettingDB("DefaultExportFormat", CStr(CInt(Value)), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID)
+        End Set
     End Property
 End Class

@@ -9,14 +9,6 @@ Partial Public Class UserOptions
 
 #Region "Order Export options"
 
-    Public WriteOnly Property DefaultExportFormat(Optional ByVal ControlName As String = "") As TFOrderIO.OrderFormatEnum
-        Set(ByVal Value As TFOrderIO.OrderFormatEnum)
-            ' This property has no getter, so ControlName is never recorded here. The enum is
-            ' saved as its integer text, so for example value 2 is saved as "2".
-            _Registry.SaveSettingDB("DefaultExportFormat", CStr(CInt(Value)), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID)
-        End Set
-
-    End Property
 
     Public Property OnsiteInvExportEnabled(Optional ByVal ControlName As String = "") As Boolean
         Get
@@ -200,7 +192,7 @@ Partial Public Class UserOptions
             ' Unlike every other setter here, this passes a priority, a database and a flag
             ' instead of the current site, station and user IDs. It therefore does not depend
             ' on those three globals being set.
-            _Registry.SaveSettingDB("ReverseAdvancedSearchOnEntry", Value.ToString, Registry.Priority.Ultimate, GlobalSettings.Database, True)
+            _Registry.SaveSettingDB("ReverseAdvancedSearchOnEntry", Value.ToString, clDatabase.Registry.Priority.Global, GlobalSettings.Database, True)
         End Set
     End Property
 
@@ -387,12 +379,16 @@ Partial Public Class UserOptions
         End Set
     End Property
 
-    Public ReadOnly Property PGPEncryptionKey(Optional ByVal ControlName As String = "") As String
+    Public Property PGPEncryptionKey(Optional ByVal ControlName As String = "") As String
         Get
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, "PGPEncryptionKey")
-            ' This property is read-only, so no setter in this class writes this key. The
-            ' default is the empty string.
+            ' The default is the empty string.
             Return _Registry.GetSettingDB("PGPEncryptionKey", "")
         End Get
+		Set(ByVal Value As String)
+			' Reads pass only the key, a default and the database, while every save also passes
+			' site, station and user IDs and two flags.
+			_Registry.SaveSettingDB("PGPEncryptionKey", Value, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, True, Globals.GlobalSettings.Database)
+		End Set
     End Property
 End Class

@@ -3,16 +3,6 @@ Imports clDatabase
 Imports log4net
 Partial Public Class UserOptions
 
-	''' <summary>
-	''' Write-only, and ControlName is ignored, so this key is never recorded in ControlHash.
-	''' </summary>
-	Public WriteOnly Property PGPEncryptionKey(Optional ByVal ControlName As String = "") As String
-		Set(ByVal Value As String)
-			' Reads pass only the key, a default and the database, while every save also passes
-			' site, station and user IDs and two flags.
-			_Registry.SaveSettingDB("PGPEncryptionKey", Value, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, True, Globals.GlobalSettings.Database)
-		End Set
-	End Property
 	Public Property PGPApplicationDataFolder(Optional ByVal ControlName As String = "") As String
 		Get
 			' ControlName defaults to an empty string to skip the mapping. Passing Nothing throws
@@ -274,22 +264,12 @@ Partial Public Class UserOptions
 			_Registry.SaveSettingDB("DefaultTransactionGridSpan", Value, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, False, False, Globals.GlobalSettings.Database)
 		End Set
 	End Property
-	''' <summary>
-	''' Members take the values 0 to 3 in declaration order. Saved settings are converted back to
-	''' this enum, so reordering or inserting members changes what stored values mean.
-	''' </summary>
-	Public Enum ReceiptNameEnum
-		StationName
-		PlatformName
-		SiteName
-		DomainName
-	End Enum
 	Public Property ReceiptName(Optional ByVal ControlName As String = "") As ReceiptNameEnum
 		Get
 			If ControlName.Length > 0 Then ControlHash.Add(ControlName, "ReceiptName")
 
-			' PlatformName is used when no receipt name has been saved.
-			Return _Registry.GetSettingDB("ReceiptName", ReceiptNameEnum.PlatformName, Globals.GlobalSettings.Database)
+			' DefaultFormat is used when no receipt name has been saved.
+			Return _Registry.GetSettingDB("ReceiptName", ReceiptNameEnum.DefaultFormat, Globals.GlobalSettings.Database)
 		End Get
 		Set(ByVal Value As ReceiptNameEnum)
 			_Registry.SaveSettingDB("ReceiptName", Value, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, True, Globals.GlobalSettings.Database)
@@ -346,13 +326,15 @@ Partial Public Class UserOptions
 			_Registry.SaveSettingDB("SignatureDeviceAttached", Value, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, False, True, Globals.GlobalSettings.Database)
 		End Set
 	End Property
-	''' <summary>
-	''' Read-only: no setter here, so this file never writes the value.
-	''' </summary>
-	Public ReadOnly Property SignatureDeviceIsCom(Optional ByVal ControlName As String = "") As Boolean
+	Public Property SignatureDeviceIsCom(Optional ByVal ControlName As String = "") As Boolean
 		Get
 			If ControlName.Length > 0 Then ControlHash.Add(ControlName, "SignatureDeviceIsCom")
 			Return _Registry.GetSettingDB("SignatureDeviceIsCom", "False", Globals.GlobalSettings.Database)
 		End Get
+        Set(ByVal Value As Boolean)
+            ' This option can only be saved, not read. It is written with the same flag arguments
+            ' as the printer-name options, not the ones most other options use.
+            _Registry.SaveSettingDB("SignatureDeviceIsCom", CStr(Value), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, False, True, GlobalSettings.Database, True, "")
+        End Set
 	End Property
 End Class

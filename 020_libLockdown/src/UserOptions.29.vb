@@ -8,13 +8,6 @@ Partial Public Class UserOptions
 #Region "Init"
 
 #Region "ComPorts"
-    Public WriteOnly Property SignatureDeviceIsCom(Optional ControlName As String = "") As Boolean
-        Set(ByVal Value As Boolean)
-            ' This option can only be saved, not read. It is written with the same flag arguments
-            ' as the printer-name options, not the ones most other options use.
-            _Registry.SaveSettingDB("SignatureDeviceIsCom", CStr(Value), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, False, True, GlobalSettings.Database, True, "")
-        End Set
-    End Property
 #End Region
 
 #Region "Force"
@@ -119,7 +112,7 @@ Partial Public Class UserOptions
         Set(ByVal Value As String)
             ' This uses the priority overload, so the value is saved at StationGroup level. The
             ' current site, station and user IDs are not passed.
-            _Registry.SaveSettingDB("AutoCloseDebtLetterPrinterName", Value, Registry.Priority.StationGroup, GlobalSettings.Database, True, String.Empty)
+            _Registry.SaveSettingDB("AutoCloseDebtLetterPrinterName", Value, Registry.Priority.Station, GlobalSettings.Database, True, String.Empty)
         End Set
     End Property
 
@@ -330,7 +323,7 @@ Partial Public Class UserOptions
                     Dim CurHierarchy As Registry.Priority = _Registry.GetSettingPriorityDB("MainStatusImage", GlobalSettings.Database)
                     ' A value held only at System level is copied at Site level instead. Every
                     ' other level is kept. Example: System gives Site, Station stays Station.
-                    SharedDocument.Update(Value, SharedDocument.GenericTemplateFileNames.MainStatusImage, SharedDocument.FileTypes.GenericTemplate, If(CurHierarchy = Registry.Priority.System, Registry.Priority.Site, CurHierarchy))
+                    SharedDocument.Update(Value, SharedDocument.GenericTemplateFileNames.MainStatusImage, SharedDocument.FileTypes.GenericTemplate, If(CurHierarchy = Registry.Priority.Global, Registry.Priority.Site, CurHierarchy))
                 End If
             End If
             ' The save comes after the copy. If SharedDocument.Update throws, the new path is not
@@ -361,7 +354,7 @@ Partial Public Class UserOptions
                     Dim CurHierarchy As Registry.Priority = _Registry.GetSettingPriorityDB("DebtLetterHeader", GlobalSettings.Database)
                     ' A System-level value maps to Site. The file is stored under the DebtLetter
                     ' type with the header file name.
-                    SharedDocument.Update(Value, SharedDocument.DebtLetterFileNames.DebtLetterHeader, SharedDocument.FileTypes.DebtLetter, If(CurHierarchy = Registry.Priority.System, Registry.Priority.Site, CurHierarchy))
+                    SharedDocument.Update(Value, SharedDocument.DebtLetterFileNames.DebtLetterHeader, SharedDocument.FileTypes.DebtLetter, If(CurHierarchy = Registry.Priority.Global, Registry.Priority.Site, CurHierarchy))
                 End If
             End If
             _Registry.SaveSettingDB("DebtLetterHeader", Value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
@@ -388,7 +381,7 @@ Partial Public Class UserOptions
                     Dim CurHierarchy As Registry.Priority = _Registry.GetSettingPriorityDB("TRIPDebtLetter", GlobalSettings.Database)
                     ' Stored under the DebtLetter type with its own file name, so it does not
                     ' overwrite the header or footer copy.
-                    SharedDocument.Update(Value, SharedDocument.DebtLetterFileNames.TRIPDebtLetter, SharedDocument.FileTypes.DebtLetter, If(CurHierarchy = Registry.Priority.System, Registry.Priority.Site, CurHierarchy))
+                    SharedDocument.Update(Value, SharedDocument.DebtLetterFileNames.TRIPDebtLetter, SharedDocument.FileTypes.DebtLetter, If(CurHierarchy = Registry.Priority.Global, Registry.Priority.Site, CurHierarchy))
                 End If
             End If
             _Registry.SaveSettingDB("TRIPDebtLetter", Value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
@@ -415,7 +408,7 @@ Partial Public Class UserOptions
                     Dim CurHierarchy As Registry.Priority = _Registry.GetSettingPriorityDB("DebtLetterFooter", GlobalSettings.Database)
                     ' A System-level value maps to Site. The order of copy then save matches the
                     ' other template setters.
-                    SharedDocument.Update(Value, SharedDocument.DebtLetterFileNames.DebtLetterFooter, SharedDocument.FileTypes.DebtLetter, If(CurHierarchy = Registry.Priority.System, Registry.Priority.Site, CurHierarchy))
+                    SharedDocument.Update(Value, SharedDocument.DebtLetterFileNames.DebtLetterFooter, SharedDocument.FileTypes.DebtLetter, If(CurHierarchy = Registry.Priority.Global, Registry.Priority.Site, CurHierarchy))
                 End If
             End If
             _Registry.SaveSettingDB("DebtLetterFooter", Value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")

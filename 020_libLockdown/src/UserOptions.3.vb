@@ -16,7 +16,7 @@ Partial Public Class UserOptions
         Set(ByVal Value As Boolean)
             ' Boolean.ToString writes "True" or "False", the same spelling the getter uses for its
             ' default.
-            _Registry.SaveSettingDB("PhoneLatticeDebitTimeEnabled", Value.ToString, Registry.Priority.SitePatch, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("PhoneLatticeDebitTimeEnabled", Value.ToString, Registry.Priority.Site, Globals.GlobalSettings.Database)
 
         End Set
     End Property
@@ -26,7 +26,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("LatticeUseFinancialInterfaceID", "True", Globals.GlobalSettings.Database)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("LatticeUseFinancialInterfaceID", Value.ToString, Registry.Priority.SitePatch, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("LatticeUseFinancialInterfaceID", Value.ToString, Registry.Priority.Site, Globals.GlobalSettings.Database)
 
         End Set
     End Property
@@ -38,7 +38,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("LatticeUseRealtimeDebitService", "False", Globals.GlobalSettings.Database)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("LatticeUseRealtimeDebitService", Value.ToString, Registry.Priority.SitePatch, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("LatticeUseRealtimeDebitService", Value.ToString, Registry.Priority.Site, Globals.GlobalSettings.Database)
         End Set
     End Property
     Public Property CalrevelDepositsSecurePakSafeOutputEnabled(Optional ByVal ControlName As String = "") As Boolean
@@ -47,7 +47,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("CalrevelDepositsSecurePakSafeOutputEnabled", "False", Globals.GlobalSettings.Database)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("CalrevelDepositsSecurePakSafeOutputEnabled", Value.ToString, Registry.Priority.SitePatch, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("CalrevelDepositsSecurePakSafeOutputEnabled", Value.ToString, Registry.Priority.Site, Globals.GlobalSettings.Database)
 
         End Set
     End Property
@@ -58,7 +58,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("CalbemexSCPAppendPhoneOrderID", "False", Globals.GlobalSettings.Database)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("CalbemexSCPAppendPhoneOrderID", Value.ToString, Registry.Priority.SitePatch, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("CalbemexSCPAppendPhoneOrderID", Value.ToString, Registry.Priority.Site, Globals.GlobalSettings.Database)
 
         End Set
     End Property
@@ -70,7 +70,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("CalbemexExternalPinIntegration", "True", Globals.GlobalSettings.Database)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("CalbemexExternalPinIntegration", Value.ToString, Registry.Priority.SitePatch, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("CalbemexExternalPinIntegration", Value.ToString, Registry.Priority.Site, Globals.GlobalSettings.Database)
 
         End Set
     End Property
@@ -82,7 +82,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("CysariaWSAppendPINToPhoneOrderID", "False", Globals.GlobalSettings.Database)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("CysariaWSAppendPINToPhoneOrderID", Value.ToString, Registry.Priority.SitePatch, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("CysariaWSAppendPINToPhoneOrderID", Value.ToString, Registry.Priority.Site, Globals.GlobalSettings.Database)
 
         End Set
     End Property
@@ -97,7 +97,7 @@ Partial Public Class UserOptions
         Set(ByVal Value As String)
             ' ToString is called on the string value itself, so assigning Nothing throws
             ' NullReferenceException before anything is saved.
-            _Registry.SaveSettingDB("PhoneLatticeSenderID", Value.ToString, Registry.Priority.SitePatch, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("PhoneLatticeSenderID", Value.ToString, Registry.Priority.Site, Globals.GlobalSettings.Database)
 
         End Set
     End Property
@@ -108,7 +108,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB(IVRResidentCreditCardAddressID, "SWIPE AT BOOKING", Globals.GlobalSettings.Database, False)
         End Get
         Set(ByVal Value As String)
-            _Registry.SaveSettingDB(IVRResidentCreditCardAddressID, Value.ToString, Registry.Priority.SitePatch, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB(IVRResidentCreditCardAddressID, Value.ToString, Registry.Priority.Site, Globals.GlobalSettings.Database)
         End Set
     End Property
 
@@ -121,7 +121,7 @@ Partial Public Class UserOptions
             ' ToString("D") stores the enum's numeric value rather than its name, which is why the
             ' default is "0". Renaming members keeps stored settings readable. Renumbering members
             ' changes what values already saved mean.
-            _Registry.SaveSettingDB("PhoneLatticeIDType", Value.ToString("D"), Registry.Priority.SitePatch, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("PhoneLatticeIDType", Value.ToString("D"), Registry.Priority.Site, Globals.GlobalSettings.Database)
 
         End Set
     End Property
@@ -134,7 +134,7 @@ Partial Public Class UserOptions
         Set(ByVal Value As LatticeDebitTimeIO.IdFields)
             ' Stored as a number, like PhoneLatticeIDType, so existing LatticeDebitTimeIO.IdFields
             ' members must keep their values.
-            _Registry.SaveSettingDB("PhoneLatticeExportIDType", Value.ToString("D"), Registry.Priority.SitePatch, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("PhoneLatticeExportIDType", Value.ToString("D"), Registry.Priority.Site, Globals.GlobalSettings.Database)
 
         End Set
     End Property
@@ -146,7 +146,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("PhoneLatticeMaxFinancialInterfaceID", "1000000", Globals.GlobalSettings.Database)
         End Get
         Set(ByVal Value As Integer)
-            _Registry.SaveSettingDB("PhoneLatticeMaxFinancialInterfaceID", Value.ToString, Registry.Priority.SitePatch, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("PhoneLatticeMaxFinancialInterfaceID", Value.ToString, Registry.Priority.Site, Globals.GlobalSettings.Database)
 
         End Set
     End Property
@@ -159,7 +159,7 @@ Partial Public Class UserOptions
         Set(ByVal Value As CysaRiaWSInterface.PINExportTypes)
             ' Stored as a number. A site that has never saved this setting reads "0", so whatever
             ' PINExportTypes maps to 0 is the effective default.
-            _Registry.SaveSettingDB("CysariaWSExportPINType", Value.ToString("D"), Registry.Priority.SitePatch, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("CysariaWSExportPINType", Value.ToString("D"), Registry.Priority.Site, Globals.GlobalSettings.Database)
 
         End Set
     End Property
@@ -169,7 +169,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("WorkSignout24HourTime", "False", Globals.GlobalSettings.Database)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("WorkSignout24HourTime", Value.ToString, Registry.Priority.SitePatch, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("WorkSignout24HourTime", Value.ToString, Registry.Priority.Site, Globals.GlobalSettings.Database)
         End Set
     End Property
 
@@ -211,7 +211,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("WorkSignoutGrossAmount", "True", Globals.GlobalSettings.Database)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("WorkSignoutGrossAmount", Value.ToString, Registry.Priority.SitePatch, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("WorkSignoutGrossAmount", Value.ToString, Registry.Priority.Site, Globals.GlobalSettings.Database)
         End Set
     End Property
 
@@ -221,7 +221,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("PayoffIgnoresMinimumBalance", "False", Globals.GlobalSettings.Database)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("PayoffIgnoresMinimumBalance", Value.ToString, Registry.Priority.SitePatch, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("PayoffIgnoresMinimumBalance", Value.ToString, Registry.Priority.Site, Globals.GlobalSettings.Database)
         End Set
     End Property
 
@@ -231,7 +231,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("DebtLetterMinDebtBalance", "0", Globals.GlobalSettings.Database)
         End Get
         Set(ByVal Value As Integer)
-            _Registry.SaveSettingDB("DebtLetterMinDebtBalance", Value.ToString, Registry.Priority.SitePatch, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("DebtLetterMinDebtBalance", Value.ToString, Registry.Priority.Site, Globals.GlobalSettings.Database)
 
         End Set
     End Property
@@ -242,7 +242,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("PreFillCCAgreement", "False", Globals.GlobalSettings.Database)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("PreFillCCAgreement", Value.ToString, Registry.Priority.SitePatch, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("PreFillCCAgreement", Value.ToString, Registry.Priority.Site, Globals.GlobalSettings.Database)
 
         End Set
     End Property
@@ -253,7 +253,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("TaxableAdmitKits", "False", Globals.GlobalSettings.Database)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("TaxableAdmitKits", Value.ToString, Registry.Priority.SitePatch, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("TaxableAdmitKits", Value.ToString, Registry.Priority.Site, Globals.GlobalSettings.Database)
 
         End Set
     End Property
@@ -264,7 +264,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("DebtLetterPrintWithAddressOnly", "False", Globals.GlobalSettings.Database)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("DebtLetterPrintWithAddressOnly", Value.ToString, Registry.Priority.SitePatch, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("DebtLetterPrintWithAddressOnly", Value.ToString, Registry.Priority.Site, Globals.GlobalSettings.Database)
 
         End Set
     End Property
@@ -275,7 +275,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("ISBAReportsEnabled", "False", Globals.GlobalSettings.Database)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("ISBAReportsEnabled", Value.ToString, Registry.Priority.SitePatch, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("ISBAReportsEnabled", Value.ToString, Registry.Priority.Site, Globals.GlobalSettings.Database)
 
         End Set
     End Property
@@ -286,7 +286,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("EnableCertificateOfAccount", "False", Globals.GlobalSettings.Database)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("EnableCertificateOfAccount", Value.ToString, Registry.Priority.SitePatch, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("EnableCertificateOfAccount", Value.ToString, Registry.Priority.Site, Globals.GlobalSettings.Database)
 
         End Set
     End Property
@@ -298,10 +298,10 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("AllowSystemPrinting", "True", Globals.GlobalSettings.Database, False)
         End Get
         Set(ByVal Value As Boolean)
-            ' Saved at Priority.System rather than SitePatch. AllowTogglePrinting below uses the
+            ' Saved at Priority.Global rather than SitePatch. AllowTogglePrinting below uses the
             ' same priority and trailing False, so keep the two printing switches consistent when
             ' changing either one.
-            _Registry.SaveSettingDB("AllowSystemPrinting", Value.ToString, Registry.Priority.System, Globals.GlobalSettings.Database, False)
+            _Registry.SaveSettingDB("AllowSystemPrinting", Value.ToString, Registry.Priority.Global, Globals.GlobalSettings.Database, False)
 
         End Set
     End Property
@@ -312,7 +312,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("AllowTogglePrinting", "False", Globals.GlobalSettings.Database, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("AllowTogglePrinting", Value.ToString, Registry.Priority.System, Globals.GlobalSettings.Database, False)
+            _Registry.SaveSettingDB("AllowTogglePrinting", Value.ToString, Registry.Priority.Global, Globals.GlobalSettings.Database, False)
 
         End Set
     End Property
@@ -322,7 +322,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("StripLettersFromNumericIDsOnSearch", "False", Globals.GlobalSettings.Database)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("StripLettersFromNumericIDsOnSearch", Value.ToString, Registry.Priority.SitePatch, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("StripLettersFromNumericIDsOnSearch", Value.ToString, Registry.Priority.Site, Globals.GlobalSettings.Database)
 
         End Set
     End Property
@@ -334,7 +334,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("StripCharactersAfterHyphenIDOnSearch", "False", Globals.GlobalSettings.Database)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("StripCharactersAfterHyphenIDOnSearch", Value.ToString, Registry.Priority.SitePatch, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("StripCharactersAfterHyphenIDOnSearch", Value.ToString, Registry.Priority.Site, Globals.GlobalSettings.Database)
 
         End Set
     End Property
@@ -346,7 +346,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("FinalizeAfterImmediateOnsitePost", "False", Globals.GlobalSettings.Database)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("FinalizeAfterImmediateOnsitePost", Value.ToString, Registry.Priority.SitePatch, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("FinalizeAfterImmediateOnsitePost", Value.ToString, Registry.Priority.Site, Globals.GlobalSettings.Database)
         End Set
     End Property
 
@@ -356,7 +356,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("ShowInventoryReceiptsEndSheet", "True", Globals.GlobalSettings.Database)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("ShowInventoryReceiptsEndSheet", Value.ToString, Registry.Priority.SitePatch, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("ShowInventoryReceiptsEndSheet", Value.ToString, Registry.Priority.Site, Globals.GlobalSettings.Database)
         End Set
     End Property
 
@@ -366,7 +366,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("PrintReportsFromPDF", "False", Globals.GlobalSettings.Database)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("PrintReportsFromPDF", Value.ToString, Registry.Priority.SitePatch, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("PrintReportsFromPDF", Value.ToString, Registry.Priority.Site, Globals.GlobalSettings.Database)
         End Set
     End Property
 
@@ -376,7 +376,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("EnableBondVoiding", "False", Globals.GlobalSettings.Database)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("EnableBondVoiding", Value.ToString, Registry.Priority.SitePatch, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("EnableBondVoiding", Value.ToString, Registry.Priority.Site, Globals.GlobalSettings.Database)
         End Set
     End Property
 
@@ -386,7 +386,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("EnableSelfBondAgencyOptions", "False", Globals.GlobalSettings.Database)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("EnableSelfBondAgencyOptions", Value.ToString, Registry.Priority.SitePatch, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("EnableSelfBondAgencyOptions", Value.ToString, Registry.Priority.Site, Globals.GlobalSettings.Database)
         End Set
     End Property
 
@@ -396,7 +396,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("FlexibleAdvancedBondingEnabled", "False", Globals.GlobalSettings.Database)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("FlexibleAdvancedBondingEnabled", Value.ToString, Registry.Priority.SitePatch, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("FlexibleAdvancedBondingEnabled", Value.ToString, Registry.Priority.Site, Globals.GlobalSettings.Database)
         End Set
     End Property
 
@@ -406,7 +406,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("FillBondAddress", "False", Globals.GlobalSettings.Database)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("FillBondAddress", Value.ToString, Registry.Priority.SitePatch, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("FillBondAddress", Value.ToString, Registry.Priority.Site, Globals.GlobalSettings.Database)
         End Set
     End Property
 

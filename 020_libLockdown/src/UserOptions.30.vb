@@ -438,10 +438,10 @@ Partial Public Class UserOptions
         End Set
     End Property
     ''' <summary>
-    ''' This property has no setter, so it can only be read here. The default "0" converts to
+    ''' The default "0" converts to
     ''' the Integer 0 on return.
     ''' </summary>
-    Public ReadOnly Property GTLVACIDebitInterfaceSiteNumber(Optional ControlName As String = "") As Integer
+    Public Property GTLVACIDebitInterfaceSiteNumber(Optional ControlName As String = "") As Integer
         Get
             If ControlName.Length > 0 Then
                 ControlHash.Add(ControlName, "GTLVACIDebitInterfaceSiteNumber")
@@ -449,6 +449,15 @@ Partial Public Class UserOptions
 
             Return _Registry.GetSettingDB("GTLVACIDebitInterfaceSiteNumber", "0", Globals.GlobalSettings.Database, True, False)
         End Get
+        Set(ByVal Value As Integer)
+
+            ' Every save passes the current site, station and user IDs, so GlobalSettings.Site,
+            ' Station and CurrentUser must all be set before any setter runs. The key text is the
+            ' name the value is saved under. Changing it in one accessor but not the other splits
+            ' reads from writes.
+            _Registry.SaveSettingDB("GTLVACIDebitInterfaceSiteNumber", Value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
+
+        End Set
     End Property
 
 

@@ -10,21 +10,6 @@ Partial Public Class UserOptions
 #End Region
 
 
-    ''' <summary>
-    ''' Write-only, so this setting is never read back through this class and never recorded in
-    ''' ControlHash. The ControlName argument is accepted but not used.
-    ''' </summary>
-    Public WriteOnly Property GTLVACIDebitInterfaceSiteNumber(Optional ByVal ControlName As String = "") As Integer
-        Set(ByVal Value As Integer)
-
-            ' Every save passes the current site, station and user IDs, so GlobalSettings.Site,
-            ' Station and CurrentUser must all be set before any setter runs. The key text is the
-            ' name the value is saved under. Changing it in one accessor but not the other splits
-            ' reads from writes.
-            _Registry.SaveSettingDB("GTLVACIDebitInterfaceSiteNumber", Value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
-
-        End Set
-    End Property
 
     ''' <summary>
     ''' In this group, the getter and the setter both pass True as their final argument to the
@@ -511,7 +496,7 @@ Partial Public Class UserOptions
     ''' Read-only, so this class can read the address and record its control, but it cannot save the
     ''' address.
     ''' </summary>
-    Public ReadOnly Property TelmateDebitWSEndpoint(Optional ByVal ControlName As String = "") As String
+    Public Property TelmateDebitWSEndpoint(Optional ByVal ControlName As String = "") As String
         Get
 
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, "TelmateDebitWSEndpoint")
@@ -519,6 +504,9 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("TelmateDebitWSEndpoint", "", GlobalSettings.Database, False, False)
 
         End Get
+        Set(ByVal Value As String)
+            _Registry.SaveSettingDB("TelmateDebitWSEndpoint", Value, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID,, True, Globals.GlobalSettings.Database)
+        End Set
     End Property
 
 End Class

@@ -4,11 +4,6 @@ Partial Public Class UserOptions
 
 
 
-    Public WriteOnly Property TelmateDebitWSEndpoint(Optional ByVal ControlName As String = "") As String
-        Set(ByVal Value As String)
-            _Registry.SaveSettingDB("TelmateDebitWSEndpoint", Value, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID,, True, Globals.GlobalSettings.Database)
-        End Set
-    End Property
 
 
     Public Property SpillmanWSUsername(Optional ByVal ControlName As String = "") As String
@@ -356,11 +351,16 @@ Partial Public Class UserOptions
         End Set
     End Property
 
-    Public ReadOnly Property ChargeCysariaDebitTimeFee(Optional ByVal ControlName As String = "") As Boolean
+    Public Property ChargeCysariaDebitTimeFee(Optional ByVal ControlName As String = "") As Boolean
         Get
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, "ChargeCysariaDebitTimeFee")
             Return _Registry.GetSettingDB("ChargeCysariaDebitTimeFee", False, Globals.GlobalSettings.Database, True)
         End Get
+        Set(value As Boolean)
+            ' Site, station and user IDs are read from Globals when the assignment runs, so the
+            ' row records whoever is logged in at that moment.
+            _Registry.SaveSettingDB("ChargeCysariaDebitTimeFee", value.ToString(), Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, True, Globals.GlobalSettings.Database, True, "")
+        End Set
     End Property
 
 End Class

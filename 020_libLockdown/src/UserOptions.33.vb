@@ -2,17 +2,6 @@ Imports clDatabase
 
 Partial Public Class UserOptions
 
-    ''' <summary>
-    ''' Write-only, with no getter, so this option never enters ControlHash and its ControlName
-    ''' argument is ignored.
-    ''' </summary>
-    WriteOnly Property ChargeCysariaDebitTimeFee(Optional ByVal ControlName As String = "") As Boolean
-        Set(value As Boolean)
-            ' Site, station and user IDs are read from Globals when the assignment runs, so the
-            ' row records whoever is logged in at that moment.
-            _Registry.SaveSettingDB("ChargeCysariaDebitTimeFee", value.ToString(), Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, True, Globals.GlobalSettings.Database, True, "")
-        End Set
-    End Property
 
     ''' <summary>
     ''' Any Integer is accepted with no range check; negative values are stored as written.

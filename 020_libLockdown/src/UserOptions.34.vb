@@ -126,7 +126,6 @@ Partial Public Class UserOptions
     End Set
   End Property
 
-  Private Property _EnableDebtCollectionVoids As String
 
   Public Property EnableDebtCollectionVoids(Optional ByVal ControlName As String = "") As Boolean
     Get
@@ -198,7 +197,7 @@ Partial Public Class UserOptions
     Set(ByVal value As Boolean)
       ' This option is saved with a Priority level instead of the current site, station and user
       ' IDs.
-      _Registry.SaveSettingDB("HandheldUnpostedCountStatus", CType(value, String), clDatabase.Registry.Priority.HighSiteStationUser, GlobalSettings.Database, False)
+      _Registry.SaveSettingDB("HandheldUnpostedCountStatus", CType(value, String), clDatabase.Registry.Priority.User, GlobalSettings.Database, False)
     End Set
   End Property
 
@@ -209,7 +208,7 @@ Partial Public Class UserOptions
     End Get
     Set(ByVal value As Boolean)
       ' Saved at Medium priority rather than against the current site, station and user.
-      _Registry.SaveSettingDB("OpenUnfinalizedInvoiceStatus", CType(value, String), clDatabase.Registry.Priority.Medium, GlobalSettings.Database, False)
+      _Registry.SaveSettingDB("OpenUnfinalizedInvoiceStatus", CType(value, String), clDatabase.Registry.Priority.Facility, GlobalSettings.Database, False)
     End Set
   End Property
 
@@ -332,14 +331,10 @@ Partial Public Class UserOptions
       ' Value.ToString writes the date in the current culture's format. Reading it back converts
       ' that text, so the saving and reading machines need matching date formats. For example,
       ' "1/2/2020" is read as 2 January under month-first and as 1 February under day-first.
-      _Registry.SaveSettingDB("FileTransferLast", CType(Value.ToString, String), clDatabase.Registry.Priority.Medium, GlobalSettings.Database, True)
+      _Registry.SaveSettingDB("FileTransferLast", CType(Value.ToString, String), clDatabase.Registry.Priority.Facility, GlobalSettings.Database, True)
     End Set
   End Property
 
-  ''' <summary>
-  ''' This is the fallback endpoint for WebServiceEndpoint when no endpoint has been saved.
-  ''' </summary>
-  Public Const LoftsURL As String = "https://www.filetransfer.example/FileTransferMgmtWS.asmx"
 
   Public ReadOnly Property CustomerSitePassword As String
     Get
@@ -382,15 +377,25 @@ Partial Public Class UserOptions
   End Property
 
 
-  ''' <summary>
-  ''' This endpoint is read-only here; it can be read and registered but not saved through this
-  ''' class.
-  ''' </summary>
-  Public ReadOnly Property CCServiceLegacyEndpoint(Optional ByVal ControlName As String = "") As String
+  Public Property CCServiceLegacyEndpoint(Optional ByVal ControlName As String = "") As String
     Get
       If ControlName.Length > 0 Then ControlHash.Add(ControlName, "CCServiceLegacyEndpoint")
       Return _Registry.GetSettingDB("CCServiceLegacyEndpoint", CType("https://secure.payments.example/Legacy/authorize.aspx", String), GlobalSettings.Database)
     End Get
+        Set(ByVal Value As String)
+            ' Every save reads the IDs of the current site, station and user.
+            ' Globals.GlobalSettings.Site, Station and CurrentUser must all be set before any
+            ' setter runs, or the save throws before anything is written.
+            _Registry.SaveSettingDB("CCServiceLegacyEndpoint",
+                  Value, Globals.GlobalSettings.Site.SiteID,
+                  Globals.GlobalSettings.Station.StationID,
+                  Globals.GlobalSettings.CurrentUser.UserID,
+                  True,
+                  True,
+                  Globals.GlobalSettings.Database,
+                  True,
+                  "")
+        End Set
   End Property
 
 End Class

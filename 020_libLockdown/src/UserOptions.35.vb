@@ -2,26 +2,6 @@ Imports clDatabase
 
 Partial Public Class UserOptions
 
-    ''' <summary>
-    ''' Write-only. Nothing in this class reads "CCServiceLegacyEndpoint" back, and ControlName goes
-    ''' unused because only getters register controls.
-    ''' </summary>
-    Public WriteOnly Property CCServiceLegacyEndpoint(Optional ByVal ControlName As String = "") As String
-        Set(ByVal Value As String)
-            ' Every save reads the IDs of the current site, station and user.
-            ' Globals.GlobalSettings.Site, Station and CurrentUser must all be set before any
-            ' setter runs, or the save throws before anything is written.
-            _Registry.SaveSettingDB("CCServiceLegacyEndpoint",
-                  Value, Globals.GlobalSettings.Site.SiteID,
-                  Globals.GlobalSettings.Station.StationID,
-                  Globals.GlobalSettings.CurrentUser.UserID,
-                  True,
-                  True,
-                  Globals.GlobalSettings.Database,
-                  True,
-                  "")
-        End Set
-    End Property
 
     Public Property CCServiceEndpoint(Optional ByVal ControlName As String = "") As String
         Get
@@ -323,13 +303,13 @@ Partial Public Class UserOptions
                IO.File.Exists(value) AndAlso
                Not Globals.GlobalSettings.StationConfig.AllowSharedFolders Then
                 ' This is read before SaveSettingDB below, so the copy is filed at the level the
-                ' setting held before this write. A setting with no stored level (Priority.None)
+                ' setting held before this write. A setting with no stored level (Priority.NoneAssigned)
                 ' is copied at DatabaseStation.
                 Dim existingpriority As clDatabase.Registry.Priority = _Registry.GetSettingPriorityDB("PaymentPlanHeaderFile", Globals.GlobalSettings.Database)
                 SharedDocument.Update(value,
                                     SharedDocument.GenericTemplateFileNames.PaymentPlanHeader,
                                     SharedDocument.FileTypes.GenericTemplate,
-                                    If(existingpriority = Registry.Priority.None, Registry.Priority.DatabaseStation, existingpriority))
+                                    If(existingpriority = Registry.Priority.NoneAssigned, Registry.Priority.Station, existingpriority))
             End If
             ' Runs whether or not the copy above was made. Value.ToString throws on Nothing, so
             ' clear the setting with "" rather than Nothing.
@@ -442,7 +422,7 @@ Partial Public Class UserOptions
                Not Globals.GlobalSettings.StationConfig.AllowSharedFolders Then
                 Dim existingpriority As clDatabase.Registry.Priority = _Registry.GetSettingPriorityDB("DebtLetter2HeaderFile", Globals.GlobalSettings.Database)
                 SharedDocument.Update(Value, SharedDocument.DebtLetterFileNames.DebtLetter2Header, SharedDocument.FileTypes.DebtLetter,
-                                       If(existingpriority = Registry.Priority.None, Registry.Priority.DatabaseStation, existingpriority))
+                                       If(existingpriority = Registry.Priority.NoneAssigned, Registry.Priority.Station, existingpriority))
             End If
             _Registry.SaveSettingDB("DebtLetter2HeaderFile",
                   Value.ToString, Globals.GlobalSettings.Site.SiteID,
@@ -479,7 +459,7 @@ Partial Public Class UserOptions
                 ' GetSettingPriorityDB with "DebtLetter2FooterFile".
                 Dim existingpriority As clDatabase.Registry.Priority = DebtLetter2FooterPriority()
                 SharedDocument.Update(Value, SharedDocument.DebtLetterFileNames.DebtLetter2Footer, SharedDocument.FileTypes.DebtLetter,
-                                       If(existingpriority = Registry.Priority.None, Registry.Priority.DatabaseStation, existingpriority))
+                                       If(existingpriority = Registry.Priority.NoneAssigned, Registry.Priority.Station, existingpriority))
             End If
             _Registry.SaveSettingDB("DebtLetter2FooterFile",
                   Value.ToString, Globals.GlobalSettings.Site.SiteID,
@@ -587,7 +567,7 @@ Partial Public Class UserOptions
                 ' there is none.
                 Dim existingpriority As clDatabase.Registry.Priority = _Registry.GetSettingPriorityDB("DebtLetter3HeaderFile", Globals.GlobalSettings.Database)
                 SharedDocument.Update(Value, SharedDocument.DebtLetterFileNames.DebtLetter3Header, SharedDocument.FileTypes.DebtLetter,
-                                       If(existingpriority = Registry.Priority.None, Registry.Priority.DatabaseStation, existingpriority))
+                                       If(existingpriority = Registry.Priority.NoneAssigned, Registry.Priority.Station, existingpriority))
             End If
             _Registry.SaveSettingDB("DebtLetter3HeaderFile",
                   Value.ToString, Globals.GlobalSettings.Site.SiteID,
@@ -621,7 +601,7 @@ Partial Public Class UserOptions
                Not Globals.GlobalSettings.StationConfig.AllowSharedFolders Then
                 Dim existingpriority As clDatabase.Registry.Priority = _Registry.GetSettingPriorityDB("DebtLetter3FooterFile", Globals.GlobalSettings.Database)
                 SharedDocument.Update(Value, SharedDocument.DebtLetterFileNames.DebtLetter3Footer, SharedDocument.FileTypes.DebtLetter,
-                                       If(existingpriority = Registry.Priority.None, Registry.Priority.DatabaseStation, existingpriority))
+                                       If(existingpriority = Registry.Priority.NoneAssigned, Registry.Priority.Station, existingpriority))
             End If
             _Registry.SaveSettingDB("DebtLetter3FooterFile",
                   Value.ToString, Globals.GlobalSettings.Site.SiteID,
@@ -657,7 +637,7 @@ Partial Public Class UserOptions
                 ' Same order as the other letter files: copy the existing local file first, then
                 ' save the path, even when no copy was made.
                 SharedDocument.Update(Value, SharedDocument.DebtLetterFileNames.DebtLetterMissedPaymentHeader, SharedDocument.FileTypes.DebtLetter,
-                                       If(existingpriority = Registry.Priority.None, Registry.Priority.DatabaseStation, existingpriority))
+                                       If(existingpriority = Registry.Priority.NoneAssigned, Registry.Priority.Station, existingpriority))
             End If
             _Registry.SaveSettingDB("DebtLetterMissedPaymentHeaderFile",
                   Value.ToString, Globals.GlobalSettings.Site.SiteID,
@@ -691,7 +671,7 @@ Partial Public Class UserOptions
                Not Globals.GlobalSettings.StationConfig.AllowSharedFolders Then
                 Dim existingpriority As clDatabase.Registry.Priority = _Registry.GetSettingPriorityDB("DebtLetterMissedPaymentFooterFile", Globals.GlobalSettings.Database)
                 SharedDocument.Update(Value, SharedDocument.DebtLetterFileNames.DebtLetterMissedPaymentFooter, SharedDocument.FileTypes.DebtLetter,
-                                       If(existingpriority = Registry.Priority.None, Registry.Priority.DatabaseStation, existingpriority))
+                                       If(existingpriority = Registry.Priority.NoneAssigned, Registry.Priority.Station, existingpriority))
             End If
             _Registry.SaveSettingDB("DebtLetterMissedPaymentFooterFile",
                           Value.ToString, Globals.GlobalSettings.Site.SiteID,
@@ -727,7 +707,7 @@ Partial Public Class UserOptions
                 ' Same order as the other letter files. A blank or missing path skips the copy,
                 ' but it is still saved.
                 SharedDocument.Update(Value, SharedDocument.DebtLetterFileNames.DebtLetterAdditionalDebtHeader, SharedDocument.FileTypes.DebtLetter,
-                                       If(existingpriority = Registry.Priority.None, Registry.Priority.DatabaseStation, existingpriority))
+                                       If(existingpriority = Registry.Priority.NoneAssigned, Registry.Priority.Station, existingpriority))
             End If
             _Registry.SaveSettingDB("DebtLetterAdditionalDebtHeaderFile",
                           Value.ToString, Globals.GlobalSettings.Site.SiteID,
@@ -745,20 +725,5 @@ Partial Public Class UserOptions
         Return Me._Registry.GetSettingPriorityDB("DebtLetterAdditionalDebtFooterFile",
                             Globals.GlobalSettings.Database)
     End Function
-    ''' <summary>
-    ''' Read-only. Only the getter exists, so this path is never saved or copied into SharedDocument
-    ''' through this class.
-    ''' </summary>
-    Public ReadOnly Property DebtLetterAdditionalDebtFooterFile(Optional ByVal ControlName As String = "") As String
-        Get
-            If ControlName.Length > 0 Then
-                ControlHash.Add(ControlName, "DebtLetterAdditionalDebtFooterFile")
-            End If
-            Return _Registry.GetSettingDB("DebtLetterAdditionalDebtFooterFile", "",
-                                       Globals.GlobalSettings.Database,
-                                       True,
-                                       False)
-        End Get
-    End Property
 
 End Class

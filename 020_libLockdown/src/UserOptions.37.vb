@@ -11,15 +11,6 @@ Partial Public Class UserOptions
 
 #Region "Interfaces"
 
-    ''' <summary>
-    ''' This switch is write-only: there is no getter, so it is never read back here and never adds
-    ''' an entry to ControlHash. ControlName is accepted but not used by the setter.
-    ''' </summary>
-    Public WriteOnly Property NewWorldMSDBondingInterfaceEnabled(Optional ControlName As String = "") As Boolean
-        Set(value As Boolean)
-            _Registry.SaveSettingDB("NewWorldMSDBondingInterfaceEnabled", value.ToString, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, True, Globals.GlobalSettings.Database, True, "")
-        End Set
-    End Property
 
     ''' <summary>
     ''' Pattern shared by every Boolean switch below. The getter records ControlName against the

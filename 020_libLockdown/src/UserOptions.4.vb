@@ -18,7 +18,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("EnableFeeIncluded", "True", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("EnableFeeIncluded", Value.ToString(), clDatabase.Registry.Priority.Software, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("EnableFeeIncluded", Value.ToString(), clDatabase.Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -45,7 +45,7 @@ Partial Public Class UserOptions
         Set(ByVal Value As Boolean)
             ' Booleans are saved as Value.ToString(), giving "True" or "False", the same spelling
             ' as the string defaults the getters pass.
-            _Registry.SaveSettingDB("MilitaryTime", Value.ToString(), clDatabase.Registry.Priority.Software, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("MilitaryTime", Value.ToString(), clDatabase.Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -55,7 +55,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("PrintWindowReceiptWithChecks", "False", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("PrintWindowReceiptWithChecks", Value.ToString(), clDatabase.Registry.Priority.Software, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("PrintWindowReceiptWithChecks", Value.ToString(), clDatabase.Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -255,7 +255,7 @@ Partial Public Class UserOptions
         Set(ByVal Value As TFFileIOBase.ReconcileImportFormats)
             ' The integer is saved, not the member name, so renumbering ReconcileImportFormats
             ' would change what already saved choices mean.
-            _Registry.SaveSettingDB("CurrentReconciliationImport", CInt(Value).ToString, clDatabase.Registry.Priority.Software, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("CurrentReconciliationImport", CInt(Value).ToString, clDatabase.Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -279,7 +279,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("EmailFundID", "0", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Integer)
-            _Registry.SaveSettingDB("EmailFundID", Value.ToString(), clDatabase.Registry.Priority.Software, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("EmailFundID", Value.ToString(), clDatabase.Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -291,7 +291,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("EmailSiteCode", "0", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Integer)
-            _Registry.SaveSettingDB("EmailSiteCode", Value.ToString(), clDatabase.Registry.Priority.Software, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("EmailSiteCode", Value.ToString(), clDatabase.Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -304,7 +304,7 @@ Partial Public Class UserOptions
         End Get
         Set(ByVal value As String)
             ' The value is saved as given, without ToString, unlike the other setters.
-            _Registry.SaveSettingDB("EmailConnectorCheckToken", value, clDatabase.Registry.Priority.Software, GlobalSettings.Database, False, "")
+            _Registry.SaveSettingDB("EmailConnectorCheckToken", value, clDatabase.Registry.Priority.Global, GlobalSettings.Database, False, "")
         End Set
     End Property
 
@@ -316,7 +316,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("TimedProductFundID", 0, GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Integer)
-            _Registry.SaveSettingDB("TimedProductFundID", Value.ToString(), clDatabase.Registry.Priority.Software, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("TimedProductFundID", Value.ToString(), clDatabase.Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -326,7 +326,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("EncryptRemoteConnectors", "False", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("EncryptRemoteConnectors", Value.ToString(), clDatabase.Registry.Priority.Software, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("EncryptRemoteConnectors", Value.ToString(), clDatabase.Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -338,7 +338,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("EncryptPhoneConnectorTrafficV2", "True", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("EncryptPhoneConnectorTrafficV2", Value.ToString(), clDatabase.Registry.Priority.Software, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("EncryptPhoneConnectorTrafficV2", Value.ToString(), clDatabase.Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -348,7 +348,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("EncryptEmailConnectorTrafficV2", "True", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("EncryptEmailConnectorTrafficV2", Value.ToString(), clDatabase.Registry.Priority.Software, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("EncryptEmailConnectorTrafficV2", Value.ToString(), clDatabase.Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -395,7 +395,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("XMLBondExportEnabled", "False", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("XMLBondExportEnabled", Value.ToString(), clDatabase.Registry.Priority.Software, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("XMLBondExportEnabled", Value.ToString(), clDatabase.Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -405,7 +405,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("UsePhoneOrderID", "False", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("UsePhoneOrderID", Value.ToString(), clDatabase.Registry.Priority.Software, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("UsePhoneOrderID", Value.ToString(), clDatabase.Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -415,7 +415,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("AllowZeroDollarOrders", "False", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("AllowZeroDollarOrders", Value.ToString(), clDatabase.Registry.Priority.Software, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("AllowZeroDollarOrders", Value.ToString(), clDatabase.Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -426,7 +426,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("PrintBondCCAgree", "True", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("PrintBondCCAgree", Value.ToString(), clDatabase.Registry.Priority.Software, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("PrintBondCCAgree", Value.ToString(), clDatabase.Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -437,7 +437,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("ShowCancelledBondsOnBondOutScreen", "True", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("ShowCancelledBondsOnBondOutScreen", Value.ToString(), clDatabase.Registry.Priority.Software, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("ShowCancelledBondsOnBondOutScreen", Value.ToString(), clDatabase.Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -447,7 +447,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("ICSKioskInterfaceEnabled", "False", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("ICSKioskInterfaceEnabled", Value.ToString(), clDatabase.Registry.Priority.Software, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("ICSKioskInterfaceEnabled", Value.ToString(), clDatabase.Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 

@@ -8,7 +8,6 @@ Imports libLockdown.DataBase
 Imports libLockdown.Database.Lockdown
 
 Partial Public Class UserOptions
-    Inherits clsDirtyAble
 
 
     ''' <summary>
@@ -270,7 +269,7 @@ Partial Public Class UserOptions
         Set(ByVal value As Double)
             ' Saved through the priority overload rather than with explicit site, station and user
             ' IDs.
-            _Registry.SaveSettingDB("CheckMemoHeight", value.ToString, clDatabase.Registry.Priority.Site_Station_UserGroup_User, Globals.GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("CheckMemoHeight", value.ToString, clDatabase.Registry.Priority.User, Globals.GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -283,7 +282,7 @@ Partial Public Class UserOptions
         Set(ByVal Value As Boolean)
             ' Uses the same priority overload as CheckMemoHeight, so both memo settings are saved
             ' at the same scope.
-            _Registry.SaveSettingDB("CheckMemoCanGrow", CStr(Value), clDatabase.Registry.Priority.Site_Station_UserGroup_User, Globals.GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("CheckMemoCanGrow", CStr(Value), clDatabase.Registry.Priority.User, Globals.GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -397,14 +396,4 @@ Partial Public Class UserOptions
         End Set
     End Property
 
-    ''' <summary>
-    ''' Read-only. This class never writes this key, so its value comes only from stored data or the
-    ''' "False" default.
-    ''' </summary>
-    Public ReadOnly Property EnableFreePhoneTimeFeeByDay(Optional ByVal ControlName As String = "") As Boolean
-        Get
-            If ControlName.Length > 0 Then ControlHash.Add(ControlName, "EnableFreePhoneTimeFeeByDay")
-            Return CBool(_Registry.GetSettingDB("EnableFreePhoneTimeFeeByDay", "False", Globals.GlobalSettings.Database, True, False))
-        End Get
-    End Property
 End Class

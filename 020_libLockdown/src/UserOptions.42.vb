@@ -46,11 +46,6 @@ Partial Public Class UserOptions
         End Set
     End Property
 
-    ''' <summary>
-    ''' Both the getter and the setter of KioskCheckRestrictionsDuringOrder use this as the store
-    ''' key, so it must hold a key before either is used.
-    ''' </summary>
-    Private Property KioskCheckRestrictionsDuringOrder_RegistryName As String
 
     Public Property KioskCheckRestrictionsDuringOrder(Optional ByVal ControlName As String = "") As Boolean
         Get
@@ -348,14 +343,22 @@ Partial Public Class UserOptions
         End Set
     End Property
 
-    ''' <summary>
-    ''' This option has no setter in this class, so its value can only be changed in the store by
-    ''' other code.
-    ''' </summary>
-    Public ReadOnly Property AllowFourDigitSKUs(Optional ByVal ControlName As String = "") As Boolean
+    Public Property AllowFourDigitSKUs(Optional ByVal ControlName As String = "") As Boolean
         Get
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, "AllowFourDigitSKUs")
             Return CBool(_Registry.GetSettingDB("AllowFourDigitSKUs", "False", GlobalSettings.Database, False, False))
         End Get
+        Set(ByVal Value As Boolean)
+            _Registry.SaveSettingDB("AllowFourDigitSKUs",
+                Value,
+                GlobalSettings.Site.SiteID,
+                GlobalSettings.Station.StationID,
+                GlobalSettings.CurrentUser.UserID,
+                True,
+                True,
+                GlobalSettings.Database,
+                True,
+                "")
+        End Set
     End Property
 End Class

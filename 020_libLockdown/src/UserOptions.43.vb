@@ -7,24 +7,6 @@ Partial Public Class UserOptions
 
 
     ''' <summary>
-    ''' This property has no getter. The option is never recorded in ControlHash and cannot be read
-    ''' through this class. ControlName is accepted here but ignored.
-    ''' </summary>
-    Public WriteOnly Property AllowFourDigitSKUs(Optional ControlName As String = "") As Boolean
-        Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("AllowFourDigitSKUs",
-                Value,
-                GlobalSettings.Site.SiteID,
-                GlobalSettings.Station.StationID,
-                GlobalSettings.CurrentUser.UserID,
-                True,
-                True,
-                GlobalSettings.Database,
-                True,
-                "")
-        End Set
-    End Property
-    ''' <summary>
     ''' The ControlHash entry is added before the setting is read. If the read throws, the control
     ''' is already registered, and a retry with the same name fails on the duplicate key. Passing
     ''' Nothing as ControlName throws on .Length. The default empty string skips registration. The
@@ -354,16 +336,6 @@ Partial Public Class UserOptions
         End Set
     End Property
 
-    ''' <summary>
-    ''' Members take the values 0, 1 and 2 in declaration order. Add new members at the end so
-    ''' existing ones keep their numbers. Otherwise any value stored as a number would map to a
-    ''' different format.
-    ''' </summary>
-    Public Enum MoneyFormatEnum
-        SignLeft
-        ParensRight
-        SignRight
-    End Enum
 
     Public Property NegativeNumberFormat(Optional ControlName As String = "") As MoneyFormatEnum
         Get
@@ -371,9 +343,9 @@ Partial Public Class UserOptions
                 ControlHash.Add(ControlName, "NegativeNumberFormat")
             End If
             ' The result is converted back to MoneyFormatEnum without a range check. If the stored
-            ' value is a number outside 0 to 2, it comes back as a value with no member name, and
+            ' value is a number outside 0 to 1, it comes back as a value with no member name, and
             ' callers must cope with that.
-            Return _Registry.GetSettingDB("NegativeNumberFormat", MoneyFormatEnum.SignLeft, GlobalSettings.Database, True, False)
+            Return _Registry.GetSettingDB("NegativeNumberFormat", MoneyFormatEnum.DefaultFormat, GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As MoneyFormatEnum)
             _Registry.SaveSettingDB("NegativeNumberFormat",
@@ -636,17 +608,17 @@ Partial Public Class UserOptions
                                     "")
         End Set
     End Property
-    ''' <summary>
-    ''' This property has no setter. The option cannot be changed through this class; it can only be
-    ''' read and registered in ControlHash.
-    ''' </summary>
-    Public ReadOnly Property DOCNumberOnCollectionsReport(Optional ControlName As String = "") As Boolean
+    Public Property DOCNumberOnCollectionsReport(Optional ControlName As String = "") As Boolean
         Get
             If ControlName.Length > 0 Then
                 ControlHash.Add(ControlName, "DOCNumberOnCollectionsReport")
             End If
             Return _Registry.GetSettingDB("DOCNumberOnCollectionsReport", False, GlobalSettings.Database, False, False)
         End Get
+        Set(ByVal value As Boolean)
+            ' Saves with the current site, station and user IDs, as most options in this class do.
+            _Registry.SaveSettingDB("DOCNumberOnCollectionsReport", value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database)
+        End Set
     End Property
 
 End Class

@@ -2,16 +2,6 @@ Imports clDatabase.Registry
 Partial Public Class UserOptions
 
 #Region "DOC MAINTENANCE IN BOOKING REPORTS"
-    ''' <summary>
-    ''' Write-only: this option has no getter, so a screen can save it but never read it back. Its
-    ''' control is never added to ControlHash.
-    ''' </summary>
-    Public WriteOnly Property DOCNumberOnCollectionsReport(Optional ByVal ControlName As String = "") As Boolean
-        Set(ByVal value As Boolean)
-            ' Saves with the current site, station and user IDs, as most options in this class do.
-            _Registry.SaveSettingDB("DOCNumberOnCollectionsReport", value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database)
-        End Set
-    End Property
 #End Region
 
 

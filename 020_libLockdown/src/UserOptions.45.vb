@@ -9,7 +9,7 @@ Partial Public Class UserOptions
     ''' <summary>
     ''' Boolean options follow one pattern. The getter optionally registers the control, then reads
     ''' text from GlobalSettings.Database with "False" as the default. The setter writes the value's
-    ''' text with Priority.Forced.
+    ''' text with Priority.Global.
     ''' </summary>
     Public Property PhoneChargesExportEnabled(Optional ByVal ControlName As String = "") As Boolean
         Get
@@ -26,7 +26,7 @@ Partial Public Class UserOptions
             Return CBool(_Registry.GetSettingDB("PhoneChargesExportEnabled", "False", GlobalSettings.Database, False, False))
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("PhoneChargesExportEnabled", Value.ToString, Registry.Priority.Forced, GlobalSettings.Database, False, "")
+            _Registry.SaveSettingDB("PhoneChargesExportEnabled", Value.ToString, Registry.Priority.Global, GlobalSettings.Database, False, "")
         End Set
     End Property
 
@@ -44,7 +44,7 @@ Partial Public Class UserOptions
         Set(ByVal Value As String)
             ' Value.ToString on a String throws NullReferenceException when Nothing is assigned.
             ' Assign String.Empty to clear the setting instead.
-            _Registry.SaveSettingDB("PhoneChargesExportLocation", Value.ToString, Registry.Priority.Forced, GlobalSettings.Database, False, "")
+            _Registry.SaveSettingDB("PhoneChargesExportLocation", Value.ToString, Registry.Priority.Global, GlobalSettings.Database, False, "")
         End Set
     End Property
 
@@ -58,7 +58,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("SelvinixBusinessRulesForAgenciesLocation", "C:\", GlobalSettings.Database, False, False)
         End Get
         Set(ByVal Value As String)
-            _Registry.SaveSettingDB("SelvinixBusinessRulesForAgenciesLocation", Value.ToString, Registry.Priority.Forced, GlobalSettings.Database, False, "")
+            _Registry.SaveSettingDB("SelvinixBusinessRulesForAgenciesLocation", Value.ToString, Registry.Priority.Global, GlobalSettings.Database, False, "")
         End Set
     End Property
 
@@ -70,7 +70,7 @@ Partial Public Class UserOptions
             Return CBool(_Registry.GetSettingDB("WellaTecInterfaceEnabled", "False", GlobalSettings.Database, False, False))
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("WellaTecInterfaceEnabled", Value.ToString, Registry.Priority.Forced, GlobalSettings.Database, False, "")
+            _Registry.SaveSettingDB("WellaTecInterfaceEnabled", Value.ToString, Registry.Priority.Global, GlobalSettings.Database, False, "")
         End Set
     End Property
 
@@ -82,7 +82,7 @@ Partial Public Class UserOptions
             Return CBool(_Registry.GetSettingDB("WellaTecCloseAccounts", "False", GlobalSettings.Database, False, False))
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("WellaTecCloseAccounts", Value.ToString, Registry.Priority.Forced, GlobalSettings.Database, False, "")
+            _Registry.SaveSettingDB("WellaTecCloseAccounts", Value.ToString, Registry.Priority.Global, GlobalSettings.Database, False, "")
         End Set
     End Property
 
@@ -94,7 +94,7 @@ Partial Public Class UserOptions
             Return CBool(_Registry.GetSettingDB("WellaTecUsePins", "False", GlobalSettings.Database, False, False))
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("WellaTecUsePins", Value.ToString, Registry.Priority.Forced, GlobalSettings.Database, False, "")
+            _Registry.SaveSettingDB("WellaTecUsePins", Value.ToString, Registry.Priority.Global, GlobalSettings.Database, False, "")
         End Set
     End Property
 
@@ -106,7 +106,7 @@ Partial Public Class UserOptions
             Return CBool(_Registry.GetSettingDB("EnableFundSweepByDate", "False", GlobalSettings.Database, False, False))
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("EnableFundSweepByDate", Value.ToString, Registry.Priority.Forced, GlobalSettings.Database, False, "")
+            _Registry.SaveSettingDB("EnableFundSweepByDate", Value.ToString, Registry.Priority.Global, GlobalSettings.Database, False, "")
         End Set
     End Property
 
@@ -118,7 +118,7 @@ Partial Public Class UserOptions
             Return CBool(_Registry.GetSettingDB("ScheduledPaymentDates", "False", GlobalSettings.Database, False, False))
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("ScheduledPaymentDates", Value.ToString, Registry.Priority.Forced, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("ScheduledPaymentDates", Value.ToString, Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -130,7 +130,7 @@ Partial Public Class UserOptions
             Return CBool(_Registry.GetSettingDB("TiburonLANDAVELInterfaceEnabled", "False", GlobalSettings.Database, False, False))
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("TiburonLANDAVELInterfaceEnabled", Value.ToString, Registry.Priority.Forced, GlobalSettings.Database, False, "")
+            _Registry.SaveSettingDB("TiburonLANDAVELInterfaceEnabled", Value.ToString, Registry.Priority.Global, GlobalSettings.Database, False, "")
         End Set
     End Property
 
@@ -142,7 +142,7 @@ Partial Public Class UserOptions
             Return CBool(_Registry.GetSettingDB("NCICJMSInterfaceEnabled", "False", GlobalSettings.Database, False, False))
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("NCICJMSInterfaceEnabled", Value.ToString, Registry.Priority.Forced, GlobalSettings.Database, False, "")
+            _Registry.SaveSettingDB("NCICJMSInterfaceEnabled", Value.ToString, Registry.Priority.Global, GlobalSettings.Database, False, "")
         End Set
     End Property
 
@@ -154,7 +154,7 @@ Partial Public Class UserOptions
             Return CBool(_Registry.GetSettingDB("ARMMSInterfaceEnabled", "False", GlobalSettings.Database, False, False))
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("ARMMSInterfaceEnabled", Value.ToString, Registry.Priority.Forced, GlobalSettings.Database, False, "")
+            _Registry.SaveSettingDB("ARMMSInterfaceEnabled", Value.ToString, Registry.Priority.Global, GlobalSettings.Database, False, "")
         End Set
     End Property
 
@@ -166,7 +166,7 @@ Partial Public Class UserOptions
             Return CBool(_Registry.GetSettingDB("EnableLatticePhoneTimeRefunds", "False", GlobalSettings.Database, False, False))
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("EnableLatticePhoneTimeRefunds", Value.ToString, Registry.Priority.Forced, GlobalSettings.Database, False, "")
+            _Registry.SaveSettingDB("EnableLatticePhoneTimeRefunds", Value.ToString, Registry.Priority.Global, GlobalSettings.Database, False, "")
         End Set
     End Property
 
@@ -180,7 +180,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("LatticePhoneTimeEndPoint", "", GlobalSettings.Database, False, False)
         End Get
         Set(ByVal Value As String)
-            _Registry.SaveSettingDB("LatticePhoneTimeEndPoint", Value.ToString, Registry.Priority.Forced, GlobalSettings.Database, False, "")
+            _Registry.SaveSettingDB("LatticePhoneTimeEndPoint", Value.ToString, Registry.Priority.Global, GlobalSettings.Database, False, "")
         End Set
     End Property
 
@@ -227,7 +227,7 @@ Partial Public Class UserOptions
             Return CBool(_Registry.GetSettingDB("PayMyJailerIncludeFacilityID", "False", GlobalSettings.Database, True, False))
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("PayMyJailerIncludeFacilityID", Value, Registry.Priority.Forced, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("PayMyJailerIncludeFacilityID", Value, Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -239,7 +239,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("PayMyJailerFacilityID", "", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As String)
-            _Registry.SaveSettingDB("PayMyJailerFacilityID", Value.ToString, Registry.Priority.Forced, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("PayMyJailerFacilityID", Value.ToString, Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -251,15 +251,10 @@ Partial Public Class UserOptions
             Return CBool(_Registry.GetSettingDB("PayMyJailerOnlyNewDebts", "False", GlobalSettings.Database, True, False))
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("PayMyJailerOnlyNewDebts", Value, Registry.Priority.Forced, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("PayMyJailerOnlyNewDebts", Value, Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 
-    ''' <summary>
-    ''' Holds the setting key instead of a literal, so the hash entry, the read and the write below
-    ''' all use the same name.
-    ''' </summary>
-    Private Property _PayMyJailerAutoAtRelease As String
 
     Public Property PayMyJailerAutoAtRelease(Optional ByVal ControlName As String = "") As Boolean
         Get
@@ -271,15 +266,10 @@ Partial Public Class UserOptions
         Set(ByVal value As Boolean)
             ' The Boolean is passed as is. The read above converts the stored text with CBool, so
             ' it must come back as "True" or "False".
-            _Registry.SaveSettingDB(_PayMyJailerAutoAtRelease, value, Registry.Priority.Forced, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB(_PayMyJailerAutoAtRelease, value, Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 
-    ''' <summary>
-    ''' Key holder for the integer setting below, shared by its hash entry, read and write in the
-    ''' same way.
-    ''' </summary>
-    Private Property _PayMyJailerAutoAtReleaseFrom As String
 
     Public Property PayMyJailerAutoAtReleaseFrom(Optional ByVal ControlName As String = "") As Integer
         Get
@@ -292,7 +282,7 @@ Partial Public Class UserOptions
         End Get
         Set(ByVal value As Integer)
             ' The Integer is passed as is. The read above converts it back with CInt.
-            _Registry.SaveSettingDB(_PayMyJailerAutoAtReleaseFrom, value, Registry.Priority.Forced, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB(_PayMyJailerAutoAtReleaseFrom, value, Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -304,7 +294,7 @@ Partial Public Class UserOptions
             Return CBool(_Registry.GetSettingDB("LogEventsInsteadOfEventViewer", "False", GlobalSettings.Database, True, False))
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("LogEventsInsteadOfEventViewer", Value.ToString, Registry.Priority.Forced, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("LogEventsInsteadOfEventViewer", Value.ToString, Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -318,7 +308,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("LogEventFolder", "C:\Lockdown", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As String)
-            _Registry.SaveSettingDB("LogEventFolder", Value.ToString, Registry.Priority.Forced, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("LogEventFolder", Value.ToString, Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -329,7 +319,7 @@ Partial Public Class UserOptions
             Return GetPathRegistrySetting(ControlName, "PositivePayExportFolder", "C:\Lockdown")
         End Get
         Set(ByVal Value As String)
-            SavePathRegistrySetting("PositivePayExportFolder", Value, Registry.Priority.Forced, GlobalSettings.Database, True, "")
+            SavePathRegistrySetting("PositivePayExportFolder", Value, Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -340,7 +330,7 @@ Partial Public Class UserOptions
             Return GetPathRegistrySetting(ControlName, _PositivePayTemplatePath, String.Empty)
         End Get
         Set(ByVal value As String)
-            _Registry.SaveSettingDB(_PositivePayTemplatePath, value.ToString, Registry.Priority.Forced, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB(_PositivePayTemplatePath, value.ToString, Registry.Priority.Global, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -352,7 +342,7 @@ Partial Public Class UserOptions
             Return CBool(_Registry.GetSettingDB("PositivePayManualExport", "False", GlobalSettings.Database, False, False))
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("PositivePayManualExport", Value.ToString, Registry.Priority.Forced, GlobalSettings.Database, False, "")
+            _Registry.SaveSettingDB("PositivePayManualExport", Value.ToString, Registry.Priority.Global, GlobalSettings.Database, False, "")
         End Set
     End Property
 
@@ -364,7 +354,7 @@ Partial Public Class UserOptions
             Return CBool(_Registry.GetSettingDB("EnableXJailBillingCodeRestriction", "False", GlobalSettings.Database, False, False))
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("EnableXJailBillingCodeRestriction", Value.ToString, Registry.Priority.Forced, GlobalSettings.Database, False, "")
+            _Registry.SaveSettingDB("EnableXJailBillingCodeRestriction", Value.ToString, Registry.Priority.Global, GlobalSettings.Database, False, "")
         End Set
     End Property
 
@@ -378,7 +368,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("XJailBillingCodePrivilegeList", "-1,5", GlobalSettings.Database, False, False)
         End Get
         Set(ByVal Value As String)
-            _Registry.SaveSettingDB("XJailBillingCodePrivilegeList", Value.ToString, Registry.Priority.Forced, GlobalSettings.Database, False, "")
+            _Registry.SaveSettingDB("XJailBillingCodePrivilegeList", Value.ToString, Registry.Priority.Global, GlobalSettings.Database, False, "")
         End Set
     End Property
 
@@ -390,7 +380,7 @@ Partial Public Class UserOptions
             Return CBool(_Registry.GetSettingDB("EnablePickListsOrderVerification", "False", GlobalSettings.Database, True, False))
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("EnablePickListsOrderVerification", Value.ToString, Registry.Priority.Forced, GlobalSettings.Database, False, "")
+            _Registry.SaveSettingDB("EnablePickListsOrderVerification", Value.ToString, Registry.Priority.Global, GlobalSettings.Database, False, "")
         End Set
     End Property
 
@@ -402,7 +392,7 @@ Partial Public Class UserOptions
             Return CBool(_Registry.GetSettingDB("SouthernSofwareCloseAccountsWithBalance", "False", GlobalSettings.Database, True, False))
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("SouthernSofwareCloseAccountsWithBalance", Value.ToString, Registry.Priority.Forced, GlobalSettings.Database, False, "")
+            _Registry.SaveSettingDB("SouthernSofwareCloseAccountsWithBalance", Value.ToString, Registry.Priority.Global, GlobalSettings.Database, False, "")
         End Set
     End Property
 
@@ -430,7 +420,7 @@ Partial Public Class UserOptions
         End Get
         Set(ByVal Value As String)
             ' Saving goes through the site/station/user overload, while the proxy endpoint below
-            ' saves with Priority.Forced. Changing one does not change how the other is written.
+            ' saves with Priority.Global. Changing one does not change how the other is written.
             _Registry.SaveSettingDB("CalbemexWebEndPoint", Value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, False, "")
         End Set
     End Property
@@ -445,7 +435,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("CalbemexWebProxyEndPoint", "https://services.vendor.example/services/calbemexproxy.asmx", GlobalSettings.Database, False, False)
         End Get
         Set(ByVal Value As String)
-            _Registry.SaveSettingDB("CalbemexWebProxyEndPoint", Value.ToString, Registry.Priority.Forced, GlobalSettings.Database, False, "")
+            _Registry.SaveSettingDB("CalbemexWebProxyEndPoint", Value.ToString, Registry.Priority.Global, GlobalSettings.Database, False, "")
         End Set
     End Property
 

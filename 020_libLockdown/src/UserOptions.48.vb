@@ -356,11 +356,14 @@ Partial Public Class UserOptions
     ''' Read-only, so this class never writes the value, and the default of 30 applies until it is
     ''' stored by other means.
     ''' </summary>
-    Public ReadOnly Property PreferredDaysInMonth(Optional ControlName As String = "") As Integer
+    Public Property PreferredDaysInMonth(Optional ControlName As String = "") As Integer
         Get
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, "PreferredDaysInMonth")
             Return CInt(_Registry.GetSettingDB("PreferredDaysInMonth", "30", GlobalSettings.Database))
         End Get
+        Set(ByVal Value As Integer)
+            _Registry.SaveSettingDB("PreferredDaysInMonth", CStr(Value), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
+        End Set
     End Property
 
 

@@ -4,16 +4,6 @@ Imports clDatabase.Registry
 
 Partial Public Class UserOptions
 
-    ''' <summary>
-    ''' Write-only, so there is no getter to read it back. CStr turns the Integer into text, for
-    ''' example 30 becomes "30". GlobalSettings.Site, Station and CurrentUser must all be
-    ''' non-Nothing, because their IDs are read here.
-    ''' </summary>
-    Public WriteOnly Property PreferredDaysInMonth(Optional ByVal ControlName As String = "") As Integer
-        Set(ByVal Value As Integer)
-            _Registry.SaveSettingDB("PreferredDaysInMonth", CStr(Value), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
-        End Set
-    End Property
 
     ''' <summary>
     ''' Pattern shared by the properties below: the getter optionally registers ControlName in
@@ -37,8 +27,8 @@ Partial Public Class UserOptions
 
         Set(ByVal Value As Boolean)
             ' Boolean.ToString writes "True" or "False", which CBool above reads back unchanged.
-            ' This setter uses the Priority.SiteWide overload, not the site, station and user IDs.
-            _Registry.SaveSettingDB("PhoneRenmerenDebitTimeEnabled", Value.ToString(), Priority.SiteWide, GlobalSettings.Database, True, "")
+            ' This setter uses the Priority.Site overload, not the site, station and user IDs.
+            _Registry.SaveSettingDB("PhoneRenmerenDebitTimeEnabled", Value.ToString(), Priority.Site, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -67,8 +57,8 @@ Partial Public Class UserOptions
         End Get
 
         Set(ByVal Value As Boolean)
-            ' Saved through Priority.SiteWide, like PhoneRenmerenDebitTimeEnabled.
-            _Registry.SaveSettingDB("RenmerenUseFinancialInterfaceID", Value.ToString(), Priority.SiteWide, GlobalSettings.Database, True, "")
+            ' Saved through Priority.Site, like PhoneRenmerenDebitTimeEnabled.
+            _Registry.SaveSettingDB("RenmerenUseFinancialInterfaceID", Value.ToString(), Priority.Site, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -81,7 +71,7 @@ Partial Public Class UserOptions
         End Get
 
         Set(ByVal Value As Boolean)
-            ' Saved with site, station and user IDs rather than Priority.SiteWide; keep that
+            ' Saved with site, station and user IDs rather than Priority.Site; keep that
             ' overload when copying a neighbouring property.
             _Registry.SaveSettingDB("LatticeSSNAPIN", Value.ToString(), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
         End Set
@@ -139,8 +129,8 @@ Partial Public Class UserOptions
             Return CBool(_Registry.GetSettingDB("EnforceDayOnAutoPostDay", "True", GlobalSettings.Database, True, False))
         End Get
         Set(ByVal Value As Boolean)
-            ' Saved through Priority.SiteWide.
-            _Registry.SaveSettingDB("EnforceDayOnAutoPostDay", Value.ToString(), Priority.SiteWide, GlobalSettings.Database, True, "")
+            ' Saved through Priority.Site.
+            _Registry.SaveSettingDB("EnforceDayOnAutoPostDay", Value.ToString(), Priority.Site, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -154,7 +144,7 @@ Partial Public Class UserOptions
         End Get
 
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("SavingsDrawerSameAsUserDrawer", Value.ToString(), Priority.SiteWide, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("SavingsDrawerSameAsUserDrawer", Value.ToString(), Priority.Site, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -167,7 +157,7 @@ Partial Public Class UserOptions
         End Get
 
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("ShowSavingsSplit", Value.ToString(), Priority.SiteWide, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("ShowSavingsSplit", Value.ToString(), Priority.Site, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -179,7 +169,7 @@ Partial Public Class UserOptions
             Return CBool(_Registry.GetSettingDB("QuaviLiaWSInterfaceEnabled", "False", GlobalSettings.Database, True, False))
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("QuaviLiaWSInterfaceEnabled", Value.ToString(), Priority.SiteWide, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("QuaviLiaWSInterfaceEnabled", Value.ToString(), Priority.Site, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -191,9 +181,9 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("QuaviLiaWSProxyEndpoint", "https://payments.example/services/QuaviLiaProxy.asmx", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As String)
-            ' Saved through Priority.SiteWide. A Nothing Value throws at ToString, so clear it
+            ' Saved through Priority.Site. A Nothing Value throws at ToString, so clear it
             ' with "".
-            _Registry.SaveSettingDB("QuaviLiaWSProxyEndpoint", Value.ToString(), Priority.SiteWide, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("QuaviLiaWSProxyEndpoint", Value.ToString(), Priority.Site, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -205,7 +195,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("ComAppDebitWSProxyEndpoint", "https://payments.example/services/ComAppDebitTimeProxy.asmx", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As String)
-            _Registry.SaveSettingDB("ComAppDebitWSProxyEndpoint", Value.ToString(), Priority.SiteWide, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("ComAppDebitWSProxyEndpoint", Value.ToString(), Priority.Site, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -217,7 +207,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("TALSALIADebitWSProxyEndpoint", "https://payments.example/services/TALSALIADebitTimeProxy.asmx", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As String)
-            _Registry.SaveSettingDB("TALSALIADebitWSProxyEndpoint", Value.ToString(), Priority.SiteWide, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("TALSALIADebitWSProxyEndpoint", Value.ToString(), Priority.Site, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -229,7 +219,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("SyvedexDebitWSProxyEndpoint", "https://payments.example/services/SyvedexDebitTimeProxy.asmx", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As String)
-            _Registry.SaveSettingDB("SyvedexDebitWSProxyEndpoint", Value.ToString(), Priority.SiteWide, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("SyvedexDebitWSProxyEndpoint", Value.ToString(), Priority.Site, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -243,9 +233,9 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("QuaviLiaWSProxySecurityToken", "", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As String)
-            ' Saved through Priority.SiteWide, like the Turnkey endpoint, so the token and
+            ' Saved through Priority.Site, like the Turnkey endpoint, so the token and
             ' endpoint share one save path.
-            _Registry.SaveSettingDB("QuaviLiaWSProxySecurityToken", Value.ToString(), Priority.SiteWide, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("QuaviLiaWSProxySecurityToken", Value.ToString(), Priority.Site, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -257,7 +247,7 @@ Partial Public Class UserOptions
             Return CBool(_Registry.GetSettingDB("TelmateBailTransactionsEnabled", "False", GlobalSettings.Database, True, False))
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("TelmateBailTransactionsEnabled", Value.ToString(), Priority.SiteWide, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("TelmateBailTransactionsEnabled", Value.ToString(), Priority.Site, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -269,7 +259,7 @@ Partial Public Class UserOptions
             Return CBool(_Registry.GetSettingDB("TelmateBookingDepositsEnabled", "False", GlobalSettings.Database, True, False))
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("TelmateBookingDepositsEnabled", Value.ToString(), Priority.SiteWide, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("TelmateBookingDepositsEnabled", Value.ToString(), Priority.Site, GlobalSettings.Database, True, "")
         End Set
     End Property
 

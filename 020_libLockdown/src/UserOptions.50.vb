@@ -33,7 +33,6 @@ Partial Public Class UserOptions
     End Property
 #End Region
 
-    Private Property _UnitTestCenterDirectory As String
     Public Property UnitTestCenterDirectory(Optional ByVal ControlName As String = "") As String
         Get
             If ControlName.Length > 0 Then
@@ -85,8 +84,8 @@ Partial Public Class UserOptions
         End Get
         Set(ByVal Value As Boolean)
             ' This SaveSettingDB overload takes a priority in place of site, station and user IDs.
-            ' The value is saved at Registry.Priority.Default.
-            _Registry.SaveSettingDB("ComAppDebitWSInterfaceEnabled", Value.ToString, Registry.Priority.Default, GlobalSettings.Database, True)
+            ' The value is saved at Registry.Priority.Global.
+            _Registry.SaveSettingDB("ComAppDebitWSInterfaceEnabled", Value.ToString, Registry.Priority.Global, GlobalSettings.Database, True)
         End Set
     End Property
     Public Property NumberOfEmailConnectorThreads(Optional ByVal ControlName As String = "") As Integer
@@ -144,7 +143,7 @@ Partial Public Class UserOptions
         End Get
         Set(ByVal value As String)
             ' This is the only setting here saved at Registry.Priority.Site rather than
-            ' Priority.Default or explicit IDs.
+            ' Priority.Global or explicit IDs.
             _Registry.SaveSettingDB("LockdownTransferAccessToken", value, Registry.Priority.Site, GlobalSettings.Database, True)
         End Set
     End Property
@@ -200,7 +199,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("CalendarEventUploadFormat", "1", GlobalSettings.Database)
         End Get
         Set(ByVal value As TFFileIOBase.CalendarEventFormats)
-            _Registry.SaveSettingDB("CalendarEventUploadFormat", value.ToString, Registry.Priority.Default, GlobalSettings.Database, True)
+            _Registry.SaveSettingDB("CalendarEventUploadFormat", value.ToString, Registry.Priority.Global, GlobalSettings.Database, True)
         End Set
     End Property
 
@@ -213,7 +212,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("CalendarEventImportPath", "", GlobalSettings.Database)
         End Get
         Set(ByVal value As String)
-            _Registry.SaveSettingDB("CalendarEventImportPath", value.ToString, Registry.Priority.Default, GlobalSettings.Database, True)
+            _Registry.SaveSettingDB("CalendarEventImportPath", value.ToString, Registry.Priority.Global, GlobalSettings.Database, True)
         End Set
     End Property
 
@@ -242,7 +241,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("VisitationScheduleUploadFormat", "1", GlobalSettings.Database)
         End Get
         Set(ByVal value As TFFileIOBase.VisitationScheduleFormats)
-            _Registry.SaveSettingDB("VisitationScheduleUploadFormat", value.ToString, Registry.Priority.Default, GlobalSettings.Database, True)
+            _Registry.SaveSettingDB("VisitationScheduleUploadFormat", value.ToString, Registry.Priority.Global, GlobalSettings.Database, True)
         End Set
     End Property
 
@@ -254,7 +253,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("VisitationScheduleImportPath", "", GlobalSettings.Database)
         End Get
         Set(ByVal value As String)
-            _Registry.SaveSettingDB("VisitationScheduleImportPath", value.ToString, Registry.Priority.Default, GlobalSettings.Database, True)
+            _Registry.SaveSettingDB("VisitationScheduleImportPath", value.ToString, Registry.Priority.Global, GlobalSettings.Database, True)
         End Set
     End Property
 
@@ -269,7 +268,7 @@ Partial Public Class UserOptions
         Set(ByVal value As LockdownTransfer.ILockdownTransferResidentUploadTypes)
             ' CStr on an enum yields its underlying number, so this stores the same numeric form
             ' as the "0" default.
-            _Registry.SaveSettingDB("ManualResidentUploadType", CStr(value), Registry.Priority.Default, GlobalSettings.Database, True)
+            _Registry.SaveSettingDB("ManualResidentUploadType", CStr(value), Registry.Priority.Global, GlobalSettings.Database, True)
         End Set
     End Property
 
@@ -283,7 +282,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("WebserviceGCDepositImportingEnabled", "True", GlobalSettings.Database)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("WebserviceGCDepositImportingEnabled", Value.ToString, Registry.Priority.Default, GlobalSettings.Database, True)
+            _Registry.SaveSettingDB("WebserviceGCDepositImportingEnabled", Value.ToString, Registry.Priority.Global, GlobalSettings.Database, True)
         End Set
     End Property
 
@@ -295,7 +294,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("IssueExportPath", "", GlobalSettings.Database)
         End Get
         Set(ByVal value As String)
-            _Registry.SaveSettingDB("IssueExportPath", value.ToString, Registry.Priority.Default, GlobalSettings.Database, True)
+            _Registry.SaveSettingDB("IssueExportPath", value.ToString, Registry.Priority.Global, GlobalSettings.Database, True)
         End Set
     End Property
 
@@ -307,7 +306,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("IssueExportEnabled", "False", GlobalSettings.Database)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("IssueExportEnabled", Value.ToString, Registry.Priority.Default, GlobalSettings.Database, True)
+            _Registry.SaveSettingDB("IssueExportEnabled", Value.ToString, Registry.Priority.Global, GlobalSettings.Database, True)
         End Set
     End Property
 
@@ -319,7 +318,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("WebExportsEnabled", "False", GlobalSettings.Database)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("WebExportsEnabled", Value.ToString, Registry.Priority.Default, GlobalSettings.Database, True)
+            _Registry.SaveSettingDB("WebExportsEnabled", Value.ToString, Registry.Priority.Global, GlobalSettings.Database, True)
         End Set
     End Property
 
@@ -472,13 +471,17 @@ Partial Public Class UserOptions
     ''' Read-only here, so this class never changes it. The 1/1/1900 default is earlier than any
     ''' real download time.
     ''' </summary>
-    Public ReadOnly Property LockdownTransferLastDepositInfoDownload(Optional ByVal ControlName As String = "") As Date
+    Public Property LockdownTransferLastDepositInfoDownload(Optional ByVal ControlName As String = "") As Date
         Get
             If ControlName.Length > 0 Then
                 ControlHash.Add(ControlName, "LockdownTransferLastDepositInfoDownload")
             End If
             Return _Registry.GetSettingDB("LockdownTransferLastDepositInfoDownload", "1/1/1900", GlobalSettings.Database, False)
         End Get
+    Set(ByVal Value As Date)
+      _Registry.SaveSettingDB("LockdownTransferLastDepositInfoDownload", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, _
+                                                 GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, False, "")
+    End Set
     End Property
 
 #End Region

@@ -3,7 +3,7 @@ Imports System.Data.SqlClient
 Imports libCommon.Geography
 Imports clDatabase
 Imports libCommon
-Imports Interop.SmartCardCoOp
+Imports SmartCardInterop
 Imports log4net
 Imports System.Web.HttpUtility
 Imports System.Xml.XPath
@@ -20,25 +20,10 @@ Imports libDebitCards
 
 Partial Public Class UserOptions
 
-  ''' <summary>
-  ''' Returned by OMSAccountingEndpoint whenever no value is stored, so a site that never saves the
-  ''' setting uses this address.
-  ''' </summary>
-  Public Const OMSAcctDefault As String = "http://oms-server.example:8081/OMS-API/Accounting?wsdl"
-  ''' <summary>
-  ''' Returned by OMSBookingEndpoint whenever no value is stored.
-  ''' </summary>
-  Public Const OMSBookDefault As String = "http://oms-server.example:8081/OMS-API/Book?wsdl"
 
 #Region "Lockdown Settings"
 
 
-  Public WriteOnly Property LockdownTransferLastDepositInfoDownload(Optional ByVal ControlName As String = "") As DateTime
-    Set(ByVal Value As Date)
-      _Registry.SaveSettingDB("LockdownTransferLastDepositInfoDownload", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, _
-                                                 GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, False, "")
-    End Set
-  End Property
   Public Property LockdownTransferLastMessagesDownload(Optional ByVal ControlName As String = "") As DateTime
     Get
       ' A control name is registered only when one is passed. The default empty string skips the
@@ -241,7 +226,7 @@ Partial Public Class UserOptions
     Set(ByVal Value As String)
       ' Saves through the Priority overload at Low, not the site, station and user form used by
       ' the sync-time setters.
-      _Registry.SaveSettingDB("OMSAccountingEndpoint", Value.ToString, Registry.Priority.Low, GlobalSettings.Database, True, "")
+      _Registry.SaveSettingDB("OMSAccountingEndpoint", Value.ToString, Registry.Priority.User, GlobalSettings.Database, True, "")
     End Set
   End Property
   Public Property OMSBookingEndpoint(Optional ByVal ControlName As String = "") As String
@@ -252,7 +237,7 @@ Partial Public Class UserOptions
       Return _Registry.GetSettingDB("OMSBookingEndpoint", OMSBookDefault, GlobalSettings.Database, True, False)
     End Get
     Set(ByVal Value As String)
-      _Registry.SaveSettingDB("OMSBookingEndpoint", Value.ToString, Registry.Priority.Low, GlobalSettings.Database, True, "")
+      _Registry.SaveSettingDB("OMSBookingEndpoint", Value.ToString, Registry.Priority.User, GlobalSettings.Database, True, "")
     End Set
   End Property
   Public Property OMSJailLocation(Optional ByVal ControlName As String = "") As String
@@ -263,7 +248,7 @@ Partial Public Class UserOptions
       Return _Registry.GetSettingDB("OMSJailLocation", "", GlobalSettings.Database, True, False)
     End Get
     Set(ByVal Value As String)
-      _Registry.SaveSettingDB("OMSJailLocation", Value.ToString, Registry.Priority.Low, GlobalSettings.Database, True, "")
+      _Registry.SaveSettingDB("OMSJailLocation", Value.ToString, Registry.Priority.User, GlobalSettings.Database, True, "")
     End Set
   End Property
   Public Property OMSLastFullSync(Optional ByVal ControlName As String = "") As DateTime
@@ -302,7 +287,7 @@ Partial Public Class UserOptions
       Return _Registry.GetSettingDB("OMSCommissaryCode", "SC", GlobalSettings.Database, True, False)
     End Get
     Set(ByVal Value As String)
-      _Registry.SaveSettingDB("OMSCommissaryCode", Value.ToString, Registry.Priority.Low, GlobalSettings.Database, True, "")
+      _Registry.SaveSettingDB("OMSCommissaryCode", Value.ToString, Registry.Priority.User, GlobalSettings.Database, True, "")
     End Set
   End Property
   Public Property OMSCommissaryCreditCode(Optional ByVal ControlName As String = "") As String
@@ -314,7 +299,7 @@ Partial Public Class UserOptions
       Return _Registry.GetSettingDB("OMSCommissaryCreditCode", "RC", GlobalSettings.Database, True, False)
     End Get
     Set(ByVal Value As String)
-      _Registry.SaveSettingDB("OMSCommissaryCreditCode", Value.ToString, Registry.Priority.Low, GlobalSettings.Database, True, "")
+      _Registry.SaveSettingDB("OMSCommissaryCreditCode", Value.ToString, Registry.Priority.User, GlobalSettings.Database, True, "")
     End Set
   End Property
   Public Property OMSATMDepositCode(Optional ByVal ControlName As String = "") As String
@@ -327,7 +312,7 @@ Partial Public Class UserOptions
       Return _Registry.GetSettingDB("OMSATMDepositCode", "KL", GlobalSettings.Database, True, False)
     End Get
     Set(ByVal Value As String)
-      _Registry.SaveSettingDB("OMSATMDepositCode", Value.ToString, Registry.Priority.Low, GlobalSettings.Database, True, "")
+      _Registry.SaveSettingDB("OMSATMDepositCode", Value.ToString, Registry.Priority.User, GlobalSettings.Database, True, "")
     End Set
   End Property
   Public Property OMSWebDepositCode(Optional ByVal ControlName As String = "") As String
@@ -338,7 +323,7 @@ Partial Public Class UserOptions
       Return _Registry.GetSettingDB("OMSWebDepositCode", "KL", GlobalSettings.Database, True, False)
     End Get
     Set(ByVal Value As String)
-      _Registry.SaveSettingDB("OMSWebDepositCode", Value.ToString, Registry.Priority.Low, GlobalSettings.Database, True, "")
+      _Registry.SaveSettingDB("OMSWebDepositCode", Value.ToString, Registry.Priority.User, GlobalSettings.Database, True, "")
     End Set
   End Property
   Public Property OMSFullSyncInterval(Optional ByVal ControlName As String = "") As OMSInterface.SyncInterval
@@ -352,7 +337,7 @@ Partial Public Class UserOptions
     End Get
     Set(ByVal Value As OMSInterface.SyncInterval)
       ' The enum value is passed as is. Its stored form must convert back to SyncInterval on read.
-      _Registry.SaveSettingDB("OMSFullSyncInterval", Value, Registry.Priority.Low, GlobalSettings.Database, True, "")
+      _Registry.SaveSettingDB("OMSFullSyncInterval", Value, Registry.Priority.User, GlobalSettings.Database, True, "")
     End Set
   End Property
   Public Property OMSPartialSyncInterval(Optional ByVal ControlName As String = "") As OMSInterface.SyncInterval
@@ -365,7 +350,7 @@ Partial Public Class UserOptions
       Return _Registry.GetSettingDB("OMSPartialSyncInterval", 1, GlobalSettings.Database, True, False)
     End Get
     Set(ByVal Value As OMSInterface.SyncInterval)
-      _Registry.SaveSettingDB("OMSPartialSyncInterval", Value, Registry.Priority.Low, GlobalSettings.Database, True, "")
+      _Registry.SaveSettingDB("OMSPartialSyncInterval", Value, Registry.Priority.User, GlobalSettings.Database, True, "")
     End Set
   End Property
 
@@ -384,7 +369,7 @@ Partial Public Class UserOptions
       Return _Registry.GetSettingDB("PerformanceIndexTransacionTypeClearedPrimary", False, GlobalSettings.Database, True, False)
     End Get
     Set(ByVal value As Boolean)
-      _Registry.SaveSettingDB("PerformanceIndexTransacionTypeClearedPrimary", value.ToString, Registry.Priority.Low, GlobalSettings.Database, True, "")
+      _Registry.SaveSettingDB("PerformanceIndexTransacionTypeClearedPrimary", value.ToString, Registry.Priority.User, GlobalSettings.Database, True, "")
     End Set
   End Property
   Public Property PerformanceIndexTransacionOrigTypeAddVoid(Optional ByVal ControlName As String = "") As Boolean
@@ -395,7 +380,7 @@ Partial Public Class UserOptions
       Return _Registry.GetSettingDB("PerformanceIndexTransacionOrigTypeAddVoid", False, GlobalSettings.Database, True, False)
     End Get
     Set(ByVal value As Boolean)
-      _Registry.SaveSettingDB("PerformanceIndexTransacionOrigTypeAddVoid", value.ToString, Registry.Priority.Low, GlobalSettings.Database, True, "")
+      _Registry.SaveSettingDB("PerformanceIndexTransacionOrigTypeAddVoid", value.ToString, Registry.Priority.User, GlobalSettings.Database, True, "")
     End Set
   End Property
   Public Property PerformanceIndexTransacionCashDrawerMoneyCountType(Optional ByVal ControlName As String = "") As Boolean
@@ -406,7 +391,7 @@ Partial Public Class UserOptions
       Return _Registry.GetSettingDB("PerformanceIndexTransacionCashDrawerMoneyCountType", False, GlobalSettings.Database, True, False)
     End Get
     Set(ByVal value As Boolean)
-      _Registry.SaveSettingDB("PerformanceIndexTransacionCashDrawerMoneyCountType", value.ToString, Registry.Priority.Low, GlobalSettings.Database, True, "")
+      _Registry.SaveSettingDB("PerformanceIndexTransacionCashDrawerMoneyCountType", value.ToString, Registry.Priority.User, GlobalSettings.Database, True, "")
     End Set
   End Property
   Public Property PerformanceIndexAccountNumberSubBankID(Optional ByVal ControlName As String = "") As Boolean
@@ -417,7 +402,7 @@ Partial Public Class UserOptions
       Return _Registry.GetSettingDB("PerformanceIndexAccountNumberSubBankID", False, GlobalSettings.Database, True, False)
     End Get
     Set(ByVal value As Boolean)
-      _Registry.SaveSettingDB("PerformanceIndexAccountNumberSubBankID", value.ToString, Registry.Priority.Low, GlobalSettings.Database, True, "")
+      _Registry.SaveSettingDB("PerformanceIndexAccountNumberSubBankID", value.ToString, Registry.Priority.User, GlobalSettings.Database, True, "")
     End Set
   End Property
   ''' <summary>
@@ -432,7 +417,7 @@ Partial Public Class UserOptions
       Return _Registry.GetSettingDB("PerformanceIndexTransactionDetailsPostingID", False, GlobalSettings.Database, True, False)
     End Get
     Set(ByVal value As Boolean)
-      _Registry.SaveSettingDB("PerformanceIndexTransactionDetailsPostingID", value.ToString, Registry.Priority.Low, GlobalSettings.Database, True, "")
+      _Registry.SaveSettingDB("PerformanceIndexTransactionDetailsPostingID", value.ToString, Registry.Priority.User, GlobalSettings.Database, True, "")
     End Set
   End Property
 #End Region
@@ -477,16 +462,4 @@ Partial Public Class UserOptions
     Return _Registry.GetSettingPriorityDB("CheckSignatureImagePath", GlobalSettings.Database)
   End Function
 
-  ''' <summary>
-  ''' Read-only here, so this class never writes the path. It reads an empty string when none is
-  ''' stored.
-  ''' </summary>
-  Public ReadOnly Property CheckSignatureImagePath(Optional ByVal ControlName As String = "") As String
-    Get
-      If ControlName.Length > 0 Then
-        ControlHash.Add(ControlName, "CheckSignatureImagePath")
-      End If
-      Return _Registry.GetSettingDB("CheckSignatureImagePath", "", GlobalSettings.Database, True, False)
-    End Get
-  End Property
 End Class

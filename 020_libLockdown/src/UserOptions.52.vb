@@ -21,7 +21,7 @@ Partial Public Class UserOptions
                 'this needs to happen before we save the setting
                 Dim oPriority As Registry.Priority = Me.CheckSignatureImagePriority
                 ' An Unspecified priority on the stored setting is sent as Database_User_Setup.
-                SharedDocument.Update(Value, SharedDocument.GenericTemplateFileNames.CheckSignatureImage, SharedDocument.FileTypes.GenericTemplate, If(oPriority = Registry.Priority.Unspecified, Registry.Priority.Database_User_Setup, oPriority))
+                SharedDocument.Update(Value, SharedDocument.GenericTemplateFileNames.CheckSignatureImage, SharedDocument.FileTypes.GenericTemplate, If(oPriority = Registry.Priority.NoneAssigned, Registry.Priority.User, oPriority))
             End If
             _Registry.SaveSettingDB("CheckSignatureImagePath", Value, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, database:=Globals.GlobalSettings.Database, isSharedDirectory:=True)
 
@@ -42,7 +42,7 @@ Partial Public Class UserOptions
             If Not String.IsNullOrWhiteSpace(Value) AndAlso File.Exists(Value) AndAlso Not Globals.GlobalSettings.StationConfig.AllowSharedFolders Then
                 'this needs to happen before we save the setting
                 Dim oPriority As Registry.Priority = Me.CheckLogoImagePriority
-                SharedDocument.Update(Value, SharedDocument.GenericTemplateFileNames.CheckLogoImage, SharedDocument.FileTypes.GenericTemplate, If(oPriority = Registry.Priority.Unspecified, Registry.Priority.Database_User_Setup, oPriority))
+                SharedDocument.Update(Value, SharedDocument.GenericTemplateFileNames.CheckLogoImage, SharedDocument.FileTypes.GenericTemplate, If(oPriority = Registry.Priority.NoneAssigned, Registry.Priority.User, oPriority))
             End If
             _Registry.SaveSettingDB("CheckLogoImagePath", Value, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, database:=Globals.GlobalSettings.Database, isSharedDirectory:=True)
         End Set
@@ -228,9 +228,9 @@ Partial Public Class UserOptions
         ' Any GroupID that is zero or negative is stored as 0. The next CurrentCheckGroupID read
         ' then falls back to the first group for the account and saves that group.
         If IsNumeric(GroupID) AndAlso GroupID > 0 Then
-            _Registry.SaveSettingDB("CurrentCheckGroup" & BankAccountID, GroupID, clDatabase.Registry.Priority.Database_User_Setup, database:=Globals.GlobalSettings.Database, isSharedDirectory:=False)
+            _Registry.SaveSettingDB("CurrentCheckGroup" & BankAccountID, GroupID, clDatabase.Registry.Priority.User, database:=Globals.GlobalSettings.Database, isSharedDirectory:=False)
         Else
-            _Registry.SaveSettingDB("CurrentCheckGroup" & BankAccountID, 0, clDatabase.Registry.Priority.Database_User_Setup, database:=Globals.GlobalSettings.Database, isSharedDirectory:=False)
+            _Registry.SaveSettingDB("CurrentCheckGroup" & BankAccountID, 0, clDatabase.Registry.Priority.User, database:=Globals.GlobalSettings.Database, isSharedDirectory:=False)
         End If
 
     End Sub
@@ -428,7 +428,7 @@ Partial Public Class UserOptions
         Set(value As String)
             ' Saved with Contingency priority and no site, station or user IDs, unlike the
             ' per-user options above. The default is an empty string.
-            _Registry.SaveSettingDB("CheckPrintingCustomTextControls", value, Registry.Priority.Contingency, Database:=Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("CheckPrintingCustomTextControls", value, Registry.Priority.Global, Database:=Globals.GlobalSettings.Database)
         End Set
         Get
             If ControlName.Length > 0 Then Me.ControlHash.Add(ControlName, "CheckPrintingCustomTextControls")
@@ -440,7 +440,7 @@ Partial Public Class UserOptions
         Set(value As String)
             ' Stored the same way as CheckPrintingCustomTextControls, with an empty string when
             ' unset.
-            _Registry.SaveSettingDB("CheckPrintingRemovedControls", value, Registry.Priority.Contingency, Database:=Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("CheckPrintingRemovedControls", value, Registry.Priority.Global, Database:=Globals.GlobalSettings.Database)
         End Set
         Get
             If ControlName.Length > 0 Then Me.ControlHash.Add(ControlName, "CheckPrintingRemovedControls")
@@ -448,14 +448,15 @@ Partial Public Class UserOptions
         End Get
     End Property
 
-    ''' <summary>
-    ''' Read-only here: this class has no setter for this key.
-    ''' </summary>
-    Public ReadOnly Property HideRectieptCheckNumber(Optional ControlName As String = "") As Boolean
+    Public Property HideRectieptCheckNumber(Optional ControlName As String = "") As Boolean
         Get
             If ControlName.Length > 0 Then Me.ControlHash.Add(ControlName, "HideRectieptCheckNumber")
             Return _Registry.GetSettingDB("HideRectieptCheckNumber", "False", Database:=Globals.GlobalSettings.Database)
         End Get
+        Set(Value As Boolean)
+            ' It passes the same flags as the scanner settings below.
+            _Registry.SaveSettingDB("HideRectieptCheckNumber", CStr(Value), Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, True, Globals.GlobalSettings.Database, True, "")
+        End Set
     End Property
 
 

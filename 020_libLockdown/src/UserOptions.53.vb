@@ -1,13 +1,6 @@
 Partial Public Class UserOptions
 
 #Region "Coin Acceptor additions 05/21/2019"
-    Public WriteOnly Property HideRectieptCheckNumber(Optional ControlName As String = "") As Boolean
-        Set(Value As Boolean)
-            ' There is no getter, so this value can be saved through this class but never bound or
-            ' read back through it. It passes the same flags as the scanner settings below.
-            _Registry.SaveSettingDB("HideRectieptCheckNumber", CStr(Value), Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, True, Globals.GlobalSettings.Database, True, "")
-        End Set
-    End Property
 
     Public Property WELSALIXBankID(Optional ControlName As String = "") As Integer
         Get
@@ -351,12 +344,16 @@ Partial Public Class UserOptions
         End Set
     End Property
 
-    Public ReadOnly Property CoinReverseLogic(Optional ControlName As String = "") As Boolean
+    Public Property CoinReverseLogic(Optional ControlName As String = "") As Boolean
         Get
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, "CoinReverseLogic")
-            ' There is no setter, so this class can read this value but never change it.
             Return CBool(_Registry.GetSettingDB("CoinReverseLogic", "False", Globals.GlobalSettings.Database, False, False))
         End Get
+        Set(ByVal value As Boolean)
+            ' Every setter reads GlobalSettings.Site.SiteID, Station.StationID and
+            ' CurrentUser.UserID, so those objects must be populated before any value is saved.
+            _Registry.SaveSettingDB("CoinReverseLogic", CStr(value), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, False, True, GlobalSettings.Database, False, "")
+        End Set
     End Property
 
 #End Region

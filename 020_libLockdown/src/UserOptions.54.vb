@@ -9,17 +9,6 @@ Partial Public Class UserOptions
 #End Region
 
 #Region "Properties"
-    ''' <summary>
-    ''' Write-only, so there is no getter, and the ControlName argument is never used or recorded in
-    ''' ControlHash.
-    ''' </summary>
-    Public WriteOnly Property CoinReverseLogic(Optional ByVal ControlName As String = "") As Boolean
-        Set(ByVal value As Boolean)
-            ' Every setter reads GlobalSettings.Site.SiteID, Station.StationID and
-            ' CurrentUser.UserID, so those objects must be populated before any value is saved.
-            _Registry.SaveSettingDB("CoinReverseLogic", CStr(value), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, False, True, GlobalSettings.Database, False, "")
-        End Set
-    End Property
     Public Property ATMBillAcceptorEnable(Optional ByVal ControlName As String = "") As Boolean
         Get
             ' ControlName must not be Nothing, because calling .Length on Nothing throws

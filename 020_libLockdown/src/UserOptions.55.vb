@@ -22,13 +22,13 @@ Partial Public Class UserOptions
                 ControlHash.Add(ControlName, "POComment")
             End If
             ' The fallback is empty text until a PO comment has been saved.
-            Return _Registry.GetSettingDB("POComment", "", Database, True, False)
+            Return _Registry.GetSettingDB("POComment", "", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As String)
             ' Passes True in the sixth argument, as the PinReportComment setters do, while the
             ' per-transaction default comment setters pass False. Keep the flag as it is when
             ' copying a setter.
-            _Registry.SaveSettingDB("POComment", Value, Site.SiteID, Station.StationID, CurrentUser.UserID, True, True, Database, True, "")
+            _Registry.SaveSettingDB("POComment", Value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
         End Set
     End Property
     ''' <summary>
@@ -45,10 +45,10 @@ Partial Public Class UserOptions
             End If
             ' Falls back to "True", so cash disbursements require a comment until the option has
             ' been saved as False.
-            Return _Registry.GetSettingDB("TransCashDisbCommentReq", "True", Database, True, False)
+            Return _Registry.GetSettingDB("TransCashDisbCommentReq", "True", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("TransCashDisbCommentReq", Value, Site.SiteID, Station.StationID, CurrentUser.UserID, True, True, Database, True, "")
+            _Registry.SaveSettingDB("TransCashDisbCommentReq", Value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
         End Set
     End Property
     ''' <summary>
@@ -62,12 +62,12 @@ Partial Public Class UserOptions
             If ControlName.Length > 0 Then
                 ControlHash.Add(ControlName, "TransCashDisbComment")
             End If
-            Return _Registry.GetSettingDB("TransCashDisbComment", "", Database, True, False)
+            Return _Registry.GetSettingDB("TransCashDisbComment", "", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As String)
             ' The comment-text setters pass False in the sixth argument, while the matching
             ' Required setters pass True.
-            _Registry.SaveSettingDB("TransCashDisbComment", Value, Site.SiteID, Station.StationID, CurrentUser.UserID, False, True, Database, True, "")
+            _Registry.SaveSettingDB("TransCashDisbComment", Value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, False, True, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -83,10 +83,10 @@ Partial Public Class UserOptions
                 ControlHash.Add(ControlName, "TransBillCommentRequired")
             End If
             ' Falls back to "True", so bill comments are required until saved otherwise.
-            Return _Registry.GetSettingDB("TransBillCommentRequired", "True", Database, True, False)
+            Return _Registry.GetSettingDB("TransBillCommentRequired", "True", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("TransBillCommentRequired", Value, Site.SiteID, Station.StationID, CurrentUser.UserID, True, True, Database, True, "")
+            _Registry.SaveSettingDB("TransBillCommentRequired", Value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
         End Set
     End Property
     ''' <summary>
@@ -100,10 +100,10 @@ Partial Public Class UserOptions
             If ControlName.Length > 0 Then
                 ControlHash.Add(ControlName, "TransBillComment")
             End If
-            Return _Registry.GetSettingDB("TransBillComment", "", Database, True, False)
+            Return _Registry.GetSettingDB("TransBillComment", "", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As String)
-            _Registry.SaveSettingDB("TransBillComment", Value, Site.SiteID, Station.StationID, CurrentUser.UserID, False, True, Database, True, "")
+            _Registry.SaveSettingDB("TransBillComment", Value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, False, True, GlobalSettings.Database, True, "")
         End Set
     End Property
     ''' <summary>
@@ -118,10 +118,10 @@ Partial Public Class UserOptions
                 ControlHash.Add(ControlName, "TransCheckCommentRequired")
             End If
             ' Falls back to "True", so check comments are required until saved otherwise.
-            Return _Registry.GetSettingDB("TransCheckCommentRequired", "True", Database, True, False)
+            Return _Registry.GetSettingDB("TransCheckCommentRequired", "True", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("TransCheckCommentRequired", Value, Site.SiteID, Station.StationID, CurrentUser.UserID, True, True, Database, True, "")
+            _Registry.SaveSettingDB("TransCheckCommentRequired", Value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
         End Set
     End Property
     ''' <summary>
@@ -135,10 +135,10 @@ Partial Public Class UserOptions
             If ControlName.Length > 0 Then
                 ControlHash.Add(ControlName, "TransCheckComment")
             End If
-            Return _Registry.GetSettingDB("TransCheckComment", "", Database, True, False)
+            Return _Registry.GetSettingDB("TransCheckComment", "", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As String)
-            _Registry.SaveSettingDB("TransCheckComment", Value, Site.SiteID, Station.StationID, CurrentUser.UserID, False, True, Database, True, "")
+            _Registry.SaveSettingDB("TransCheckComment", Value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, False, True, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -154,10 +154,10 @@ Partial Public Class UserOptions
                 ControlHash.Add(ControlName, "TransReleaseCommentRequired")
             End If
             ' Falls back to "True", so release comments are required until saved otherwise.
-            Return _Registry.GetSettingDB("TransReleaseCommentRequired", "True", Database, True, False)
+            Return _Registry.GetSettingDB("TransReleaseCommentRequired", "True", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("TransReleaseCommentRequired", Value, Site.SiteID, Station.StationID, CurrentUser.UserID, True, True, Database, True, "")
+            _Registry.SaveSettingDB("TransReleaseCommentRequired", Value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
         End Set
     End Property
     ''' <summary>
@@ -173,10 +173,10 @@ Partial Public Class UserOptions
             End If
             ' Until a release comment is saved, this returns the fallback text "Balance at
             ' Release".
-            Return _Registry.GetSettingDB("TransReleaseComment", "Balance at Release", Database, True, False)
+            Return _Registry.GetSettingDB("TransReleaseComment", "Balance at Release", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As String)
-            _Registry.SaveSettingDB("TransReleaseComment", Value, Site.SiteID, Station.StationID, CurrentUser.UserID, False, True, Database, True, "")
+            _Registry.SaveSettingDB("TransReleaseComment", Value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, False, True, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -193,10 +193,10 @@ Partial Public Class UserOptions
             End If
             ' Unlike the disbursement, release, fix and sweep flags, money counts fall back to not
             ' requiring a comment.
-            Return _Registry.GetSettingDB("TransCountCommentReq", "False", Database, True, False)
+            Return _Registry.GetSettingDB("TransCountCommentReq", "False", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("TransCountCommentReq", Value, Site.SiteID, Station.StationID, CurrentUser.UserID, True, True, Database, True, "")
+            _Registry.SaveSettingDB("TransCountCommentReq", Value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
 
         End Set
     End Property
@@ -211,10 +211,10 @@ Partial Public Class UserOptions
             If ControlName.Length > 0 Then
                 ControlHash.Add(ControlName, "TransCountComment")
             End If
-            Return _Registry.GetSettingDB("TransCountComment", "", Database, True, False)
+            Return _Registry.GetSettingDB("TransCountComment", "", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As String)
-            _Registry.SaveSettingDB("TransCountComment", Value, Site.SiteID, Station.StationID, CurrentUser.UserID, False, True, Database, True, "")
+            _Registry.SaveSettingDB("TransCountComment", Value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, False, True, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -231,10 +231,10 @@ Partial Public Class UserOptions
             End If
             ' Falls back to "False", the same as money counts, so deposits need no comment until
             ' the option is saved as True.
-            Return _Registry.GetSettingDB("TransDepositCommentReq", "False", Database, True, False)
+            Return _Registry.GetSettingDB("TransDepositCommentReq", "False", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("TransDepositCommentReq", Value, Site.SiteID, Station.StationID, CurrentUser.UserID, True, True, Database, True, "")
+            _Registry.SaveSettingDB("TransDepositCommentReq", Value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
 
         End Set
     End Property
@@ -249,10 +249,10 @@ Partial Public Class UserOptions
             If ControlName.Length > 0 Then
                 ControlHash.Add(ControlName, "TransDepositComment")
             End If
-            Return _Registry.GetSettingDB("TransDepositComment", "", Database, True, False)
+            Return _Registry.GetSettingDB("TransDepositComment", "", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As String)
-            _Registry.SaveSettingDB("TransDepositComment", Value, Site.SiteID, Station.StationID, CurrentUser.UserID, False, True, Database, True, "")
+            _Registry.SaveSettingDB("TransDepositComment", Value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, False, True, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -268,10 +268,10 @@ Partial Public Class UserOptions
                 ControlHash.Add(ControlName, "TransFixCommentReq")
             End If
             ' Falls back to "True", so fix comments are required until saved otherwise.
-            Return _Registry.GetSettingDB("TransFixCommentReq", "True", Database, True, False)
+            Return _Registry.GetSettingDB("TransFixCommentReq", "True", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("TransFixCommentReq", Value, Site.SiteID, Station.StationID, CurrentUser.UserID, True, True, Database, True, "")
+            _Registry.SaveSettingDB("TransFixCommentReq", Value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
         End Set
     End Property
     ''' <summary>
@@ -285,10 +285,10 @@ Partial Public Class UserOptions
             If ControlName.Length > 0 Then
                 ControlHash.Add(ControlName, "TransFixComment")
             End If
-            Return _Registry.GetSettingDB("TransFixComment", "", Database, True, False)
+            Return _Registry.GetSettingDB("TransFixComment", "", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As String)
-            _Registry.SaveSettingDB("TransFixComment", Value, Site.SiteID, Station.StationID, CurrentUser.UserID, False, True, Database, True, "")
+            _Registry.SaveSettingDB("TransFixComment", Value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, False, True, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -304,10 +304,10 @@ Partial Public Class UserOptions
                 ControlHash.Add(ControlName, "TransSweepCommentReq")
             End If
             ' Falls back to "True", so sweep comments are required until saved otherwise.
-            Return _Registry.GetSettingDB("TransSweepCommentReq", "True", Database, True, False)
+            Return _Registry.GetSettingDB("TransSweepCommentReq", "True", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("TransSweepCommentReq", Value, Site.SiteID, Station.StationID, CurrentUser.UserID, True, True, Database, True, "")
+            _Registry.SaveSettingDB("TransSweepCommentReq", Value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
         End Set
     End Property
     ''' <summary>
@@ -322,10 +322,10 @@ Partial Public Class UserOptions
                 ControlHash.Add(ControlName, "TransSweepComment")
             End If
             ' Until a sweep comment is saved, this returns the fallback text "Profit Sweep".
-            Return _Registry.GetSettingDB("TransSweepComment", "Profit Sweep", Database, True, False)
+            Return _Registry.GetSettingDB("TransSweepComment", "Profit Sweep", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As String)
-            _Registry.SaveSettingDB("TransSweepComment", Value, Site.SiteID, Station.StationID, CurrentUser.UserID, False, True, Database, True, "")
+            _Registry.SaveSettingDB("TransSweepComment", Value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, False, True, GlobalSettings.Database, True, "")
         End Set
     End Property
     ''' <summary>
@@ -342,10 +342,10 @@ Partial Public Class UserOptions
             End If
             ' Falls back to "False", so Comment1 on the report stays display only until the option
             ' is saved as True.
-            Return _Registry.GetSettingDB("PinReportComment1Enabled", "False", Database, True, False)
+            Return _Registry.GetSettingDB("PinReportComment1Enabled", "False", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("PinReportComment1Enabled", Value, Site.SiteID, Station.StationID, CurrentUser.UserID, True, True, Database, True, "")
+            _Registry.SaveSettingDB("PinReportComment1Enabled", Value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
         End Set
     End Property
     ''' <summary>
@@ -360,12 +360,12 @@ Partial Public Class UserOptions
             If ControlName.Length > 0 Then
                 ControlHash.Add(ControlName, "PinReportComment1")
             End If
-            Return _Registry.GetSettingDB("PinReportComment1", "", Database, True, False)
+            Return _Registry.GetSettingDB("PinReportComment1", "", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As String)
             ' Unlike the transaction comment texts, the report labels save with True in the sixth
             ' argument.
-            _Registry.SaveSettingDB("PinReportComment1", Value, Site.SiteID, Station.StationID, CurrentUser.UserID, True, True, Database, True, "")
+            _Registry.SaveSettingDB("PinReportComment1", Value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
         End Set
     End Property
     ''' <summary>
@@ -381,10 +381,10 @@ Partial Public Class UserOptions
                 ControlHash.Add(ControlName, "PinReportComment2Enabled")
             End If
             ' Falls back to "False", so Comment2 stays display only until enabled.
-            Return _Registry.GetSettingDB("PinReportComment2Enabled", "False", Database, True, False)
+            Return _Registry.GetSettingDB("PinReportComment2Enabled", "False", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("PinReportComment2Enabled", Value, Site.SiteID, Station.StationID, CurrentUser.UserID, True, True, Database, True, "")
+            _Registry.SaveSettingDB("PinReportComment2Enabled", Value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
         End Set
     End Property
     ''' <summary>
@@ -399,10 +399,10 @@ Partial Public Class UserOptions
             If ControlName.Length > 0 Then
                 ControlHash.Add(ControlName, "PinReportComment2")
             End If
-            Return _Registry.GetSettingDB("PinReportComment2", "", Database, True, False)
+            Return _Registry.GetSettingDB("PinReportComment2", "", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As String)
-            _Registry.SaveSettingDB("PinReportComment2", Value, Site.SiteID, Station.StationID, CurrentUser.UserID, True, True, Database, True, "")
+            _Registry.SaveSettingDB("PinReportComment2", Value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -420,13 +420,13 @@ Partial Public Class UserOptions
             ' This fallback is a string that must be parsed into a date, while LastTagRemittance
             ' uses a date literal. "1/1/1990" reads as the first of January whether the culture
             ' puts the day or the month first, so the fallback comes out the same on any culture.
-            Return _Registry.GetSettingDB("LastBondSweep", "1/1/1990", Database, True, False)
+            Return _Registry.GetSettingDB("LastBondSweep", "1/1/1990", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As DateTime)
             ' DateTime.ToString uses the current culture and includes the time. A 3 April value
             ' saves as "4/3/…" under a month-first culture and reads back as 4 March under a
             ' day-first one, so save and read must run under the same date format.
-            _Registry.SaveSettingDB("LastBondSweep", Value.ToString, Site.SiteID, Station.StationID, CurrentUser.UserID, True, True, Database, True, "")
+            _Registry.SaveSettingDB("LastBondSweep", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
         End Set
     End Property
     ''' <summary>
@@ -442,10 +442,10 @@ Partial Public Class UserOptions
             End If
             ' #1/1/1900# is a Visual Basic date literal and is always month/day/year, whatever the
             ' culture. It is what this returns until a remittance date has been saved.
-            Return _Registry.GetSettingDB("LastTagRemittance", #1/1/1900#, Database, True, False)
+            Return _Registry.GetSettingDB("LastTagRemittance", #1/1/1900#, GlobalSettings.Database, True, False)
         End Get
         Set(ByVal value As DateTime)
-            _Registry.SaveSettingDB("LastTagRemittance", value.ToString, Site.SiteID, Station.StationID, CurrentUser.UserID, True, True, Database, True, "")
+            _Registry.SaveSettingDB("LastTagRemittance", value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
         End Set
     End Property
     ''' <summary>
@@ -461,12 +461,12 @@ Partial Public Class UserOptions
             End If
             ' Goes through GlobalSettings.Registry rather than the _Registry field, so this option
             ' does not touch _Registry.
-            Return GlobalSettings.Registry.GetSettingDB("TRIPDebtOlderThanDate", #1/1/1900#, Database, True, False)
+            Return GlobalSettings.Registry.GetSettingDB("TRIPDebtOlderThanDate", #1/1/1900#, GlobalSettings.Database, True, False)
         End Get
         Set(ByVal value As DateTime)
             ' Saved with the same culture-dependent ToString as the other dates, so it reads back
             ' correctly only under the same date format.
-            GlobalSettings.Registry.SaveSettingDB("TRIPDebtOlderThanDate", value.ToString, Site.SiteID, Station.StationID, CurrentUser.UserID, True, True, Database, True, "")
+            GlobalSettings.Registry.SaveSettingDB("TRIPDebtOlderThanDate", value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -482,11 +482,11 @@ Partial Public Class UserOptions
                 ControlHash.Add(ControlName, "LastTagRemittanceUserID")
             End If
             ' Falls back to "0", so 0 means no remitting user has been recorded yet.
-            Return _Registry.GetSettingDB("LastTagRemittanceUserID", "0", Database, True, False)
+            Return _Registry.GetSettingDB("LastTagRemittanceUserID", "0", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal value As Integer)
             ' The user ID is stored as text and converted back to Integer on read.
-            _Registry.SaveSettingDB("LastTagRemittanceUserID", value.ToString, Site.SiteID, Station.StationID, CurrentUser.UserID, True, True, Database, True, "")
+            _Registry.SaveSettingDB("LastTagRemittanceUserID", value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -501,12 +501,12 @@ Partial Public Class UserOptions
             If ControlName.Length > 0 Then
                 ControlHash.Add(ControlName, "EnableAutoTransCommentEditing")
             End If
-            Return _Registry.GetSettingDB("EnableAutoTransCommentEditing", "False", Database, True, False)
+            Return _Registry.GetSettingDB("EnableAutoTransCommentEditing", "False", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
             ' Boolean.ToString yields "True" or "False", the same spellings as the getters'
             ' fallback strings. Saved values and fallbacks are therefore written the same way.
-            _Registry.SaveSettingDB("EnableAutoTransCommentEditing", Value.ToString, Site.SiteID, Station.StationID, CurrentUser.UserID, True, True, Database, True, "")
+            _Registry.SaveSettingDB("EnableAutoTransCommentEditing", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -521,10 +521,10 @@ Partial Public Class UserOptions
             If ControlName.Length > 0 Then
                 ControlHash.Add(ControlName, "EnableAutoTransTotalAmountEditing")
             End If
-            Return _Registry.GetSettingDB("EnableAutoTransTotalAmountEditing", "False", Database, True, False)
+            Return _Registry.GetSettingDB("EnableAutoTransTotalAmountEditing", "False", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("EnableAutoTransTotalAmountEditing", Value.ToString, Site.SiteID, Station.StationID, CurrentUser.UserID, True, True, Database, True, "")
+            _Registry.SaveSettingDB("EnableAutoTransTotalAmountEditing", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -539,10 +539,10 @@ Partial Public Class UserOptions
             If Controlname.Length > 0 Then
                 ControlHash.Add(Controlname, "WriteOffOwedTagsOnRelease")
             End If
-            Return _Registry.GetSettingDB("WriteOffOwedTagsOnRelease", "False", Database, True, False)
+            Return _Registry.GetSettingDB("WriteOffOwedTagsOnRelease", "False", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("WriteOffOwedTagsOnRelease", Value.ToString, Site.SiteID, Station.StationID, CurrentUser.UserID, True, True, Database, True, "")
+            _Registry.SaveSettingDB("WriteOffOwedTagsOnRelease", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -558,13 +558,13 @@ Partial Public Class UserOptions
             End If
             ' Falls back to "False", so a station reports no card reader until the option is saved
             ' as True.
-            Return _Registry.GetSettingDB("CCRdrPresent", "False", Database, True, False)
+            Return _Registry.GetSettingDB("CCRdrPresent", "False", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
             ' This is the only switch setter that passes False in the sixth argument. The other
             ' switches, including CreditCardReaderIsEncrypted, pass True; keep this difference
             ' when copying.
-            _Registry.SaveSettingDB("CCRdrPresent", Value.ToString, Site.SiteID, Station.StationID, CurrentUser.UserID, False, True, Database, True, "")
+            _Registry.SaveSettingDB("CCRdrPresent", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, False, True, GlobalSettings.Database, True, "")
         End Set
     End Property
     ''' <summary>
@@ -579,10 +579,10 @@ Partial Public Class UserOptions
             End If
             ' Falls back to "False", so swipes are treated as not encrypted until the option is
             ' saved as True.
-            Return _Registry.GetSettingDB("CreditCardReaderIsEncrypted", "False", Database, True, False)
+            Return _Registry.GetSettingDB("CreditCardReaderIsEncrypted", "False", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("CreditCardReaderIsEncrypted", Value.ToString, Site.SiteID, Station.StationID, CurrentUser.UserID, True, True, Database, True, "")
+            _Registry.SaveSettingDB("CreditCardReaderIsEncrypted", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -596,10 +596,10 @@ Partial Public Class UserOptions
             If Controlname.Length > 0 Then
                 ControlHash.Add(Controlname, "AllowMultipleRemittances")
             End If
-            Return _Registry.GetSettingDB("AllowMultipleRemittances", "False", Database, True, False)
+            Return _Registry.GetSettingDB("AllowMultipleRemittances", "False", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal value As Boolean)
-            _Registry.SaveSettingDB("AllowMultipleRemittances", value.ToString, Site.SiteID, Station.StationID, CurrentUser.UserID, True, True, Database, True, "")
+            _Registry.SaveSettingDB("AllowMultipleRemittances", value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -616,10 +616,10 @@ Partial Public Class UserOptions
             End If
             ' One of the few switches whose fallback is "True", so remitting credits is enabled
             ' until the option is saved as False.
-            Return _Registry.GetSettingDB("EnableRemitCredits", "True", Database, True, False)
+            Return _Registry.GetSettingDB("EnableRemitCredits", "True", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("EnableRemitCredits", Value.ToString, Site.SiteID, Station.StationID, CurrentUser.UserID, True, True, Database, True, "")
+            _Registry.SaveSettingDB("EnableRemitCredits", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -638,10 +638,10 @@ Partial Public Class UserOptions
                 ControlHash.Add(ControlName, "DisableBackorderFills")
             End If
             ' Falls back to "False" until the option is saved.
-            Return _Registry.GetSettingDB("DisableBackorderFills", "False", Database, True, False)
+            Return _Registry.GetSettingDB("DisableBackorderFills", "False", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("DisableBackorderFills", Value.ToString, Site.SiteID, Station.StationID, CurrentUser.UserID, True, True, Database, True, "")
+            _Registry.SaveSettingDB("DisableBackorderFills", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -653,15 +653,17 @@ Partial Public Class UserOptions
     ''' <returns>Default is false</returns>
     ''' <remarks>A new PullSheet was required so that a TRACKER unit could be retrieved from the Controller and traced to the Backorder. This enabled the ability to
     ''' track superfluous units that would previously be "Lost" because there was no way to program them for the next outage.</remarks>
-    Public ReadOnly Property AlternatePullSheetReport(Optional ByVal ControlName As String = "") As Boolean
+    Public Property AlternatePullSheetReport(Optional ByVal ControlName As String = "") As Boolean
         Get
-            ' There is no setter, so this option cannot be changed through UserOptions. It reads
-            ' False until the settings table holds another value under this key.
+            ' It reads False until the settings table holds another value under this key.
             If ControlName.Length > 0 Then
                 ControlHash.Add(ControlName, "AlternatePullSheetReport")
             End If
-            Return _Registry.GetSettingDB("AlternatePullSheetReport", "False", Database, True, False)
+            Return _Registry.GetSettingDB("AlternatePullSheetReport", "False", GlobalSettings.Database, True, False)
         End Get
+        Set(value As Boolean)
+            _Registry.SaveSettingDB("AlternatePullSheetReport", value.ToString, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, True, Globals.GlobalSettings.Database)
+        End Set
     End Property
 
 

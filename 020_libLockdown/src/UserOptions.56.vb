@@ -14,16 +14,6 @@ Partial Public Class UserOptions
 
 #Region "Public Properties - User Options"
 
-    ''' <summary>
-    ''' This property is write-only, so it has no getter and never adds a control name to
-    ''' ControlHash. The ControlName argument is there only to match the signature of the other
-    ''' properties.
-    ''' </summary>
-    Public WriteOnly Property AlternatePullSheetReport(Optional ControlName As String = "") As Boolean
-        Set(value As Boolean)
-            _Registry.SaveSettingDB("AlternatePullSheetReport", value.ToString, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, True, Globals.GlobalSettings.Database)
-        End Set
-    End Property
 
     Public Property PullSheetLocationFilter(Optional ControlName As String = "") As Integer
         Get
@@ -374,14 +364,17 @@ Partial Public Class UserOptions
     End Property
 
     ''' <summary>
-    ''' This property is read-only, and this class gives no way to save its value. The getter still
+    ''' The getter
     ''' adds the control name to ControlHash, so a control can be bound to the key.
     ''' </summary>
-    Public ReadOnly Property UCInvoicePrintingResidentHousingReceiptChk(Optional ControlName As String = "") As Boolean
+    Public Property UCInvoicePrintingResidentHousingReceiptChk(Optional ControlName As String = "") As Boolean
         Get
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, "UCInvoicePrintingResidentHousingReceiptChk")
             Return CBool(_Registry.GetSettingDB("UCInvoicePrintingResidentHousingReceiptChk", "False", Globals.GlobalSettings.Database))
         End Get
+        Set(ByVal Value As Boolean)
+            _Registry.SaveSettingDB("UCInvoicePrintingResidentHousingReceiptChk", Value.ToString(), Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, True, Globals.GlobalSettings.Database, True, "")
+        End Set
     End Property
 
 

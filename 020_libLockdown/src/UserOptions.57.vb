@@ -2,14 +2,6 @@ Imports clDatabase
 
 Partial Public Class UserOptions
 
-    ''' <summary>
-    ''' Has only a setter, so no getter ever adds this option to ControlHash.
-    ''' </summary>
-    Public WriteOnly Property UCInvoicePrintingResidentHousingReceiptChk(Optional ByVal ControlName As String = "") As Boolean
-        Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("UCInvoicePrintingResidentHousingReceiptChk", Value.ToString(), Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, True, Globals.GlobalSettings.Database, True, "")
-        End Set
-    End Property
     Public Property UCInvoicePrintingResidentDetailsChk(Optional ByVal ControlName As String = "") As Boolean
         Get
             ' An empty ControlName skips the registration, so plain reads never touch ControlHash.

@@ -17,7 +17,7 @@ Partial Public Class UserOptions
         Set(ByVal value As Date)
             ' Uses a different SaveSettingDB overload from the rest of the class. It passes a
             ' Priority and no site, station or user IDs.
-            _Registry.SaveSettingDB(_LastRapidACHBatchDate, value, clDatabase.Registry.Priority.Database, GlobalSettings.Database, False, "")
+            _Registry.SaveSettingDB(_LastRapidACHBatchDate, value, clDatabase.Registry.Priority.Global, GlobalSettings.Database, False, "")
         End Set
     End Property
 
@@ -217,26 +217,16 @@ Partial Public Class UserOptions
     ' Therefore, it would make sense to store the order and then run a stage validation procedure the results of which would be to store
     ' any validated orders. 
 
-    Public Enum AutoOrderPosting
-        ''' <summary>
-        ''' Values are saved as their numbers, not their names. Renumbering or reordering members
-        ''' changes what settings already stored mean.
-        ''' </summary>
-        Disabled = 0
-        MatchHostname = 1
-        MatchUsername = 2 ' if we choose this new user accounts may not be able to be added
-        AutoPost = 3
-    End Enum
     Public Property AutoOrderPostingSetting(Optional ByVal ControlName As String = "") As AutoOrderPosting
         Get
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, "AutoOrderPostingSetting")
-            ' The default "0" reads back as Disabled, so auto posting is off until a value is
+            ' The default "0" reads back as None, so auto posting is off until a value is
             ' saved.
             Return _Registry.GetSettingDB("AutoOrderPostingSetting", "0", GlobalSettings.Database)
         End Get
         Set(ByVal Value As AutoOrderPosting)
             ' Saved through CInt, so the stored form is the member's number. For example
-            ' MatchUsername is stored as 2.
+            ' FullAuto is stored as 2.
             _Registry.SaveSettingDB("AutoOrderPostingSetting", CInt(Value), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, False, "")
         End Set
     End Property

@@ -10,7 +10,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("ShowReportHeaderFooter", "True", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("ShowReportHeaderFooter", Value.ToString(), Registry.Priority.FORCE_MACHINE, GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("ShowReportHeaderFooter", Value.ToString(), Registry.Priority.Station, GlobalSettings.Database, True, "")
         End Set
     End Property
 

@@ -389,14 +389,16 @@ Partial Public Class UserOptions
     End Property
 
     ''' <summary>
-    ''' This property has no setter, so the value can only change in the settings store itself. When
-    ''' nothing is saved, it reads as 100.
+    ''' When nothing is saved, it reads as 100.
     ''' </summary>
-    Public ReadOnly Property NorrofenBondMinimumInmateFullSync(Optional ByVal ControlName As String = "") As Long
+    Public Property NorrofenBondMinimumInmateFullSync(Optional ByVal ControlName As String = "") As Long
         Get
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, "NorrofenBondMinimumInmateFullSync")
             Return _Registry.GetSettingDB("NorrofenBondMinimumInmateFullSync", CStr(100), GlobalSettings.Database)
         End Get
+        Set(ByVal Value As Long)
+            _Registry.SaveSettingDB("NorrofenBondMinimumInmateFullSync", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, False)
+        End Set
     End Property
 
 End Class

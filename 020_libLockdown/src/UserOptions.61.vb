@@ -10,15 +10,6 @@ Partial Public Class UserOptions
 
 #Region " Norrofen "
 
-    ''' <summary>
-    ''' Write-only, so it has no getter and is never registered in ControlHash. The last argument to
-    ''' SaveSettingDB is False here, where the other setters in this class pass True.
-    ''' </summary>
-    Public WriteOnly Property NorrofenBondMinimumInmateFullSync(Optional ByVal ControlName As String = "") As Long
-        Set(ByVal Value As Long)
-            _Registry.SaveSettingDB("NorrofenBondMinimumInmateFullSync", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, False)
-        End Set
-    End Property
 
     Public Property NorrofenSaveWarrantNumberOnBonds(Optional ControlName As String = "") As Boolean
         Get
@@ -203,7 +194,7 @@ Partial Public Class UserOptions
     Public Sub SetCashDrawerCountRequest(DrawerID As Integer, Value As Date, UserID As Integer)
         LogToLog4Net("Setting cashdrawerid of registry to " & DrawerID, EventLogType.Debug, New LogWrapper(Me.GetType()))
         _Registry.CashDrawerID = DrawerID
-        _Registry.SaveSettingDB("CashdrawerCountRequest", Value, Registry.Priority.Critical, GlobalSettings.Database, False, String.Empty, False, UserID)
+        _Registry.SaveSettingDB("CashdrawerCountRequest", Value, Registry.Priority.Global, GlobalSettings.Database, False, String.Empty, False, UserID)
         _Registry.CashDrawerID = 0
     End Sub
 
@@ -214,13 +205,13 @@ Partial Public Class UserOptions
     Public WriteOnly Property CashdrawerCountResponse(DrawerID As Integer) As String
         Set(ByVal value As String)
             _Registry.CashDrawerID = DrawerID
-            _Registry.SaveSettingDB("CashdrawerCountResponse", value, Registry.Priority.Critical, GlobalSettings.Database, False, String.Empty)
+            _Registry.SaveSettingDB("CashdrawerCountResponse", value, Registry.Priority.Global, GlobalSettings.Database, False, String.Empty)
             ' The request is cleared only when the response parses to a number above zero. For
             ' example, "125.50" clears it, while "0" or "-1" leaves it pending. Clearing writes
             ' 1/1/1900, the same value CashdrawerCountRequest returns when nothing is stored, so a
             ' cleared request reads as no request. CDbl throws on non-numeric text, and by then
             ' the response row has already been written.
-            If CDbl(value) > 0 Then _Registry.SaveSettingDB("CashdrawerCountRequest", #1/1/1900#, Registry.Priority.Critical, GlobalSettings.Database, False, String.Empty)
+            If CDbl(value) > 0 Then _Registry.SaveSettingDB("CashdrawerCountRequest", #1/1/1900#, Registry.Priority.Global, GlobalSettings.Database, False, String.Empty)
             _Registry.CashDrawerID = 0
         End Set
     End Property
@@ -237,7 +228,7 @@ Partial Public Class UserOptions
         _Registry.CashDrawerID = DrawerID
         ' The drawer scope is set before the save and reset to 0 after it, as in the other cash
         ' drawer calls.
-        _Registry.SaveSettingDB("CashDrawerBalanceStatus", Value, Registry.Priority.Critical, GlobalSettings.Database, False, String.Empty, False)
+        _Registry.SaveSettingDB("CashDrawerBalanceStatus", Value, Registry.Priority.Global, GlobalSettings.Database, False, String.Empty, False)
         _Registry.CashDrawerID = 0
     End Sub
     Public Function GetCashDrawerBalanceStatus(DrawerID As Integer) As Long
@@ -277,7 +268,6 @@ Partial Public Class UserOptions
 #Region " UI Feature Switches "
 
 
-    Private Property _EstimateTaxOnCommissionsReports() As String
 
     Public Property EstimateTaxOnCommissionsReports(Optional ControlName As String = "") As String
         Get
@@ -292,7 +282,6 @@ Partial Public Class UserOptions
     End Property
 
 
-    Private Property _UseSecureFileDialog() As String
 
     Public Property UseSecureFileDialog(Optional ControlName As String = "") As Boolean
         Get
@@ -308,7 +297,6 @@ Partial Public Class UserOptions
 
 #Region " Calbemex Payments - Reset PINS "
 
-    Private Property _CalbemexResetPins() As String
 
     Public Property CalbemexResetPinsForFacility(FacilityID As Integer, Optional ControlName As String = "") As Boolean
         Get
@@ -330,7 +318,6 @@ Partial Public Class UserOptions
 
 #Region " SQL Stats Updating "
 
-    Private Property _SQLStatsUpdate() As String
 
     Public Property SQLStatsUpdate(Optional ControlName As String = "") As Boolean
         Get
@@ -344,7 +331,6 @@ Partial Public Class UserOptions
         End Set
     End Property
 
-    Private Property _SQLStatsUpdateFrequency() As String
 
     Public Property SQLStatsUpdateFrequency(Optional ControlName As String = "") As Integer
         Get
@@ -357,7 +343,6 @@ Partial Public Class UserOptions
         End Set
     End Property
 
-    Private Property _LastSQLStatsUpdate() As String
 
     Public Property LastSQLStatsUpdate(Optional ControlName As String = "") As Date
         Get
@@ -376,7 +361,6 @@ Partial Public Class UserOptions
 
 #Region " Failed to add Unique Index to the Accounts Table "
 
-    Private Property _FailedToAddUniqueIndexToAccounts() As String
 
     Public Property FailedToAddUniqueIndexToAccounts(Optional ControlName As String = "") As String
         Get

@@ -346,7 +346,7 @@ Partial Public Class UserOptions
             If Not String.IsNullOrWhiteSpace(Value) AndAlso IO.File.Exists(Value) Then
                 If Not GlobalSettings.StationConfig.AllowSharedFolders Then
                     Dim StoredPriority As Registry.Priority = _Registry.GetSettingPriorityDB("ReportHeaderImagePath", GlobalSettings.Database)
-                    SharedDocument.Update(Value, SharedDocument.GenericTemplateFileNames.CustomHeaderImage, SharedDocument.FileTypes.GenericTemplate, If(StoredPriority = Registry.Priority.None, Registry.Priority.Site, StoredPriority))
+                    SharedDocument.Update(Value, SharedDocument.GenericTemplateFileNames.CustomHeaderImage, SharedDocument.FileTypes.GenericTemplate, If(StoredPriority = Registry.Priority.NoneAssigned, Registry.Priority.Site, StoredPriority))
                 End If
             End If
             _Registry.SaveSettingDB("ReportHeaderImagePath", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")

@@ -94,10 +94,10 @@ Partial Public Class UserOptions
             Return CInt(_Registry.GetSettingDB("ResidentXMLExportSensitiveRestrictionID", CStr(0), GlobalSettings.Database, True, False))
         End Get
         Set(value As Integer)
-            ' Saves with Priority.SystemUserSetting instead of the site, station and user IDs
+            ' Saves with Priority.User instead of the site, station and user IDs
             ' passed by most setters. All four ResidentXMLExportSensitive settings use this form,
             ' so new settings in that group should match it.
-            _Registry.SaveSettingDB("ResidentXMLExportSensitiveRestrictionID", value.ToString, Priority.SystemUserSetting, GlobalSettings.Database, True, String.Empty)
+            _Registry.SaveSettingDB("ResidentXMLExportSensitiveRestrictionID", value.ToString, Priority.User, GlobalSettings.Database, True, String.Empty)
         End Set
     End Property
 
@@ -108,7 +108,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("ResidentXMLExportSensitiveSearchFormat", String.Empty, GlobalSettings.Database, True, False)
         End Get
         Set(value As String)
-            _Registry.SaveSettingDB("ResidentXMLExportSensitiveSearchFormat", value, Priority.SystemUserSetting, GlobalSettings.Database, True, String.Empty)
+            _Registry.SaveSettingDB("ResidentXMLExportSensitiveSearchFormat", value, Priority.User, GlobalSettings.Database, True, String.Empty)
         End Set
     End Property
 
@@ -118,7 +118,7 @@ Partial Public Class UserOptions
             Return CBool(_Registry.GetSettingDB("ResidentXMLExportSensitiveNameScrub", "False", GlobalSettings.Database, True, False))
         End Get
         Set(value As Boolean)
-            _Registry.SaveSettingDB("ResidentXMLExportSensitiveNameScrub", value.ToString(), Priority.SystemUserSetting, GlobalSettings.Database, True, String.Empty)
+            _Registry.SaveSettingDB("ResidentXMLExportSensitiveNameScrub", value.ToString(), Priority.User, GlobalSettings.Database, True, String.Empty)
         End Set
     End Property
 
@@ -128,7 +128,7 @@ Partial Public Class UserOptions
             Return CBool(_Registry.GetSettingDB("ResidentXMLExportSensitiveBirthdayScrub", "False", GlobalSettings.Database, True, False))
         End Get
         Set(value As Boolean)
-            _Registry.SaveSettingDB("ResidentXMLExportSensitiveBirthdayScrub", value.ToString(), Priority.SystemUserSetting, GlobalSettings.Database, True, String.Empty)
+            _Registry.SaveSettingDB("ResidentXMLExportSensitiveBirthdayScrub", value.ToString(), Priority.User, GlobalSettings.Database, True, String.Empty)
         End Set
     End Property
 
@@ -361,15 +361,18 @@ Partial Public Class UserOptions
         End Set
     End Property
 
-    Public ReadOnly Property PayrollDeductionFormat(Optional ByVal ControlName As String = "") As FinancialEntity.PayrollDeductionFormat
+    Public Property PayrollDeductionFormat(Optional ByVal ControlName As String = "") As FinancialEntity.PayrollDeductionFormat
         Get
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, "PayrollDeductionFormat")
             ' CType does not check the stored integer against the enum, so an unknown number comes
             ' back as an undefined PayrollDeductionFormat instead of failing. With nothing stored
-            ' the result is the value 0. The property is read-only, so this class never writes the
-            ' setting.
+            ' the result is the value 0.
             Return CType(CInt(_Registry.GetSettingDB("PayrollDeductionFormat", "0", GlobalSettings.Database, True, False)), FinancialEntity.PayrollDeductionFormat)
         End Get
+        Set(Value As FinancialEntity.PayrollDeductionFormat)
+            ' Stores the enum's underlying integer as text, not its name.
+            _Registry.SaveSettingDB("PayrollDeductionFormat", CStr(CInt(Value)), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database)
+        End Set
     End Property
 
 End Class

@@ -3,13 +3,6 @@ Imports clDatabase.Registry
 Partial Public Class UserOptions
 
 
-    WriteOnly Property PayrollDeductionFormat(Optional ControlName As String = "") As FinancialEntity.PayrollDeductionFormat
-        Set(Value As FinancialEntity.PayrollDeductionFormat)
-            ' Stores the enum's underlying integer as text, not its name. The property is
-            ' write-only, so the value cannot be read back through this class.
-            _Registry.SaveSettingDB("PayrollDeductionFormat", CStr(CInt(Value)), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database)
-        End Set
-    End Property
 
     Property ReversePaygradeLevels(Optional ControlName As String = "") As Boolean
         Get
@@ -278,11 +271,6 @@ Partial Public Class UserOptions
         End Set
     End Property
 
-    ''' <summary>
-    ''' Holds the setting key for DebitCardBarcodeScanner. Both the getter and the setter use it as
-    ''' the key, so it must hold the setting name before either runs.
-    ''' </summary>
-    Private Property _DebitCardBarcodeScanner As String
     Property DebitCardBarcodeScanner(Optional ControlName As String = "") As Boolean
         Get
             If ControlName.Length > 0 AndAlso Not ControlHash.Contains(ControlName) Then
@@ -297,11 +285,6 @@ Partial Public Class UserOptions
         End Set
     End Property
 
-    ''' <summary>
-    ''' Holds the setting key for EnforceFullBatchImport. It must hold the setting name before the
-    ''' property is read or written.
-    ''' </summary>
-    Private Property _EnforceFullBatchImport As String
     Property EnforceFullBatchImport(Optional ControlName As String = "") As Boolean
         Get
             If ControlName.Length > 0 AndAlso Not ControlHash.Contains(ControlName) Then
@@ -328,11 +311,6 @@ Partial Public Class UserOptions
         End Set
     End Property
 
-    ''' <summary>
-    ''' Holds the setting key for LastLTProductUpload. It must be set before the property is read or
-    ''' written, since both accessors pass it to the registry.
-    ''' </summary>
-    Private Property sLastLTProductUpload As String
 
     Property LastLTProductUpload(Optional ControlName As String = "") As Date
         Get

@@ -583,19 +583,6 @@ Partial Public Class UserOptions
         End Set
     End Property
 
-    ''' <summary>
-    ''' This property has no setter, so this class only reads the value and never writes it.
-    ''' </summary>
-    Public ReadOnly Property ResidentDepositImport(Optional ByVal ControlName As String = "") As Boolean
-        Get
-            If ControlName.Length > 0 Then
-                ControlHash.Add(ControlName, "ResidentDepositImport")
-            End If
-            ' The stored text is returned as Boolean. It reads as False until a value that
-            ' converts to True is stored under this key.
-            Return _Registry.GetSettingDB("ResidentDepositImport", "False", Globals.GlobalSettings.Database, True, False)
-        End Get
-    End Property
 
 
 End Class

@@ -1,11 +1,6 @@
 Partial Public Class UserOptions
     Private _Registry As clDatabase.Registry
 
-    Public WriteOnly Property AutoPostOnlyItemsWithin(Optional ByVal ControlName As String = "") As Boolean
-        Set(ByVal Value As Boolean)
-            Me._Registry.SaveSettingDB("AutoPostOnlyItemsWithin", Value.ToString, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, True, Globals.GlobalSettings.Database, True, "")
-        End Set
-    End Property
 
     Public Property AutoPostOnlyItemsWithinSkipWeb(Optional ByVal ControlName As String = "") As Boolean
         Get

@@ -144,7 +144,7 @@ Partial Public Class UserOptions
         Else
             ' Local paths are always saved at Medium priority, whatever priority the caller
             ' passed.
-            _Registry.SaveSettingDB(SettingName & "Local", Value, Registry.Priority.Medium, Database, Cache, sPriorValue)
+            _Registry.SaveSettingDB(SettingName & "Local", Value, Registry.Priority.Facility, Database, Cache, sPriorValue)
         End If
     End Sub
 
@@ -191,7 +191,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("DisableCommissionGetTotals", "False", Globals.GlobalSettings.Database, True, False)
         End Get
         Set(value As Boolean)
-            _Registry.SaveSettingDB("DisableCommissionGetTotals", value.ToString, Registry.Priority.High, Globals.GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("DisableCommissionGetTotals", value.ToString, Registry.Priority.Global, Globals.GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -201,7 +201,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("ShowUnverifiedItemsAsOutOfStock", "False", Globals.GlobalSettings.Database, True, False)
         End Get
         Set(value As Boolean)
-            _Registry.SaveSettingDB("ShowUnverifiedItemsAsOutOfStock", value.ToString, Registry.Priority.High, Globals.GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("ShowUnverifiedItemsAsOutOfStock", value.ToString, Registry.Priority.Global, Globals.GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -211,7 +211,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("FinancialInterfacesMinuteMod", "5", Globals.GlobalSettings.Database, True, False)
         End Get
         Set(value As Integer)
-            _Registry.SaveSettingDB("FinancialInterfacesMinuteMod", value.ToString, Registry.Priority.High, Globals.GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("FinancialInterfacesMinuteMod", value.ToString, Registry.Priority.Global, Globals.GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -221,7 +221,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("FinancialInterfacesBatchSize", "50", Globals.GlobalSettings.Database, True, False)
         End Get
         Set(value As Integer)
-            _Registry.SaveSettingDB("FinancialInterfacesBatchSize", value.ToString, Registry.Priority.High, Globals.GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("FinancialInterfacesBatchSize", value.ToString, Registry.Priority.Global, Globals.GlobalSettings.Database, True, "")
         End Set
     End Property
     Public Property ARMMSFileFilter(Optional ByVal ControlName As String = "") As Boolean
@@ -230,7 +230,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("ARMMSFileFilter", "SBSO_*.txt", Globals.GlobalSettings.Database, True, False)
         End Get
         Set(value As Boolean)
-            _Registry.SaveSettingDB("ARMMSFileFilter", value.ToString, Registry.Priority.High, Globals.GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("ARMMSFileFilter", value.ToString, Registry.Priority.Global, Globals.GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -240,7 +240,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("ResidentTaxBySubtotal", "False", Globals.GlobalSettings.Database, True, False)
         End Get
         Set(value As Boolean)
-            _Registry.SaveSettingDB("ResidentTaxBySubtotal", value.ToString, Registry.Priority.High, Globals.GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("ResidentTaxBySubtotal", value.ToString, Registry.Priority.Global, Globals.GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -250,7 +250,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("AutoImportCustomerOrders", "False", Globals.GlobalSettings.Database, True, False)
         End Get
         Set(value As Boolean)
-            _Registry.SaveSettingDB("AutoImportCustomerOrders", value.ToString, Registry.Priority.High, Globals.GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("AutoImportCustomerOrders", value.ToString, Registry.Priority.Global, Globals.GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -260,7 +260,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("ShowBinLocInPlaceOfStockLocOnResidentReceipts", "False", Globals.GlobalSettings.Database, True, False)
         End Get
         Set(value As Boolean)
-            _Registry.SaveSettingDB("ShowBinLocInPlaceOfStockLocOnResidentReceipts", value.ToString, Registry.Priority.High, Globals.GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("ShowBinLocInPlaceOfStockLocOnResidentReceipts", value.ToString, Registry.Priority.Global, Globals.GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -272,7 +272,7 @@ Partial Public Class UserOptions
             Return Globals.GlobalSettings.Registry.GetSettingDB("OrderVerificationCreditImport", "False", Globals.GlobalSettings.Database, True, False)
         End Get
         Set(value As Boolean)
-            Globals.GlobalSettings.Registry.SaveSettingDB("OrderVerificationCreditImport", value.ToString, Registry.Priority.High, Globals.GlobalSettings.Database, True, "")
+            Globals.GlobalSettings.Registry.SaveSettingDB("OrderVerificationCreditImport", value.ToString, Registry.Priority.Global, Globals.GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -282,7 +282,7 @@ Partial Public Class UserOptions
             Return Globals.GlobalSettings.Registry.GetSettingDB("OrderVerificationCreditExport", "False", Globals.GlobalSettings.Database, True, False)
         End Get
         Set(value As Boolean)
-            Globals.GlobalSettings.Registry.SaveSettingDB("OrderVerificationCreditExport", value.ToString, Registry.Priority.High, Globals.GlobalSettings.Database, True, "")
+            Globals.GlobalSettings.Registry.SaveSettingDB("OrderVerificationCreditExport", value.ToString, Registry.Priority.Global, Globals.GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -294,7 +294,7 @@ Partial Public Class UserOptions
         Set(value As Date)
             ' Date.ToString uses the current culture's format. The stored text is therefore read
             ' back with whatever culture is active on the reading machine.
-            Globals.GlobalSettings.Registry.SaveSettingDB("LastOrderVerificationCreditExport", value.ToString, Registry.Priority.High, Globals.GlobalSettings.Database, True, "")
+            Globals.GlobalSettings.Registry.SaveSettingDB("LastOrderVerificationCreditExport", value.ToString, Registry.Priority.Global, Globals.GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -304,7 +304,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("CreditWithWarehouseReceiptView", "False", Globals.GlobalSettings.Database, True, False)
         End Get
         Set(value As Boolean)
-            _Registry.SaveSettingDB("CreditWithWarehouseReceiptView", value.ToString, Registry.Priority.High, Globals.GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("CreditWithWarehouseReceiptView", value.ToString, Registry.Priority.Global, Globals.GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -314,7 +314,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("DeactiveItemsOnProductImport", "True", Globals.GlobalSettings.Database, True, False)
         End Get
         Set(value As Boolean)
-            _Registry.SaveSettingDB("DeactiveItemsOnProductImport", value.ToString, Registry.Priority.High, Globals.GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("DeactiveItemsOnProductImport", value.ToString, Registry.Priority.Global, Globals.GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -324,7 +324,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("AllowMultilineProductsOnWarehouseReceipts", "True", Globals.GlobalSettings.Database, True, False)
         End Get
         Set(value As Boolean)
-            _Registry.SaveSettingDB("AllowMultilineProductsOnWarehouseReceipts", value.ToString, Registry.Priority.High, Globals.GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("AllowMultilineProductsOnWarehouseReceipts", value.ToString, Registry.Priority.Global, Globals.GlobalSettings.Database, True, "")
         End Set
     End Property
     Public Property PrintReceiptOnOrderVerify(Optional ByVal ControlName As String = "") As Boolean
@@ -333,7 +333,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("PrintReceiptOnOrderVerify", "False", Globals.GlobalSettings.Database, True, False)
         End Get
         Set(value As Boolean)
-            _Registry.SaveSettingDB("PrintReceiptOnOrderVerify", value.ToString, Registry.Priority.High, Globals.GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("PrintReceiptOnOrderVerify", value.ToString, Registry.Priority.Global, Globals.GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -348,7 +348,7 @@ Partial Public Class UserOptions
         Set(value As Boolean)
             ' Smart card settings are saved at Medium priority, while most settings in this class
             ' are saved at High.
-            _Registry.SaveSettingDB("UseSmartCardService", value.ToString, Registry.Priority.Medium, Globals.GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("UseSmartCardService", value.ToString, Registry.Priority.Facility, Globals.GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -358,7 +358,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("SmartCardReaderPresent", "False", Globals.GlobalSettings.Database, True, False)
         End Get
         Set(value As Boolean)
-            _Registry.SaveSettingDB("SmartCardReaderPresent", value.ToString, Registry.Priority.Medium, Globals.GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("SmartCardReaderPresent", value.ToString, Registry.Priority.Facility, Globals.GlobalSettings.Database, True, "")
         End Set
     End Property
 #End Region '"Smart Card Options"
@@ -370,7 +370,7 @@ Partial Public Class UserOptions
         End Get
         Set(value As Boolean)
             ' Saved at Medium priority, unlike the High-priority settings around it.
-            _Registry.SaveSettingDB("SmartPodKioskIncludeDebt", value.ToString, Registry.Priority.Medium, Globals.GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("SmartPodKioskIncludeDebt", value.ToString, Registry.Priority.Facility, Globals.GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -380,7 +380,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("EnableFinancialBackup", "True", Globals.GlobalSettings.Database, True, False)
         End Get
         Set(value As Boolean)
-            _Registry.SaveSettingDB("EnableFinancialBackup", value.ToString, Registry.Priority.High, Globals.GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("EnableFinancialBackup", value.ToString, Registry.Priority.Global, Globals.GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -390,7 +390,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("CheckForCountsOnCreditAdjust", "False", Globals.GlobalSettings.Database, True, False)
         End Get
         Set(value As Boolean)
-            _Registry.SaveSettingDB("CheckForCountsOnCreditAdjust", value.ToString, Registry.Priority.High, Globals.GlobalSettings.Database, True, "")
+            _Registry.SaveSettingDB("CheckForCountsOnCreditAdjust", value.ToString, Registry.Priority.Global, Globals.GlobalSettings.Database, True, "")
         End Set
     End Property
 

@@ -2,15 +2,6 @@ Partial Public Class UserOptions
 
 
     ''' <summary>
-    ''' This property is write-only, so the value can be stored here but not read back through this
-    ''' class. ControlName is ignored, and nothing is added to ControlHash.
-    ''' </summary>
-    Public WriteOnly Property WesternUnionResidentIOLastExport(Optional ControlName As String = "") As Date
-        Set(Value As Date)
-            _Registry.SaveSettingDB("WesternUnionResidentIOLastExport", CStr(Value), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, False, "")
-        End Set
-    End Property
-    ''' <summary>
     ''' This key is separate from TelerusLastExport, and writing one never updates the other.
     ''' </summary>
     Public Property LastTelerusExport(Optional ControlName As String = "") As Date
@@ -180,6 +171,21 @@ Partial Public Class UserOptions
         End Get
         Set(Value As Boolean)
             _Registry.SaveSettingDB("NetDataInterfaceEnabled", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Name of the NetData export file, written in the import folder; empty until it is set.
+    ''' </summary>
+    Public Property NetDataFileName(Optional ControlName As String = "") As String
+        Get
+            If ControlName.Length > 0 Then
+                ControlHash.Add(ControlName, "NetDataFileName")
+            End If
+            Return _Registry.GetSettingDB("NetDataFileName", "", GlobalSettings.Database, True, False)
+        End Get
+        Set(Value As String)
+            _Registry.SaveSettingDB("NetDataFileName", Value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
         End Set
     End Property
 
@@ -408,16 +414,19 @@ Partial Public Class UserOptions
     End Property
 
     ''' <summary>
-    ''' There is no setter, so this switch cannot be changed through this class. CStr(False)
+    ''' CStr(False)
     ''' supplies "False" as the default.
     ''' </summary>
-    Public ReadOnly Property TiberonInterfaceEnabled(Optional ControlName As String = "") As Boolean
+    Public Property TiberonInterfaceEnabled(Optional ControlName As String = "") As Boolean
         Get
             If ControlName.Length > 0 Then
                 ControlHash.Add(ControlName, "TiberonInterfaceEnabled")
             End If
             Return CBool(_Registry.GetSettingDB("TiberonInterfaceEnabled", CStr(False), GlobalSettings.Database, True, False))
         End Get
+    Set(ByVal Value As Boolean)
+      _Registry.SaveSettingDB("TiberoninterfaceEnabled", Value, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, True, Globals.GlobalSettings.Database, True, "")
+    End Set
     End Property
 
 

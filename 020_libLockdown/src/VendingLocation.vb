@@ -427,12 +427,12 @@ Public Class VendingLocationDetailList
                 db.AddSelectParameter("VendingLocationID", Value)
                 ' Rows sort by VendingRow, then VendingColumn, both ascending. These are strings,
                 ' so the order is textual and "10" comes before "2".
-                db.AddSelectParameter("VendingRow", Nothing, Nothing, clDatabase.SearchParameter.OrderCriteriaEnum.ASC)
-                db.AddSelectParameter("VendingColumn", Nothing, Nothing, clDatabase.SearchParameter.OrderCriteriaEnum.ASC)
+                db.AddSelectParameter("VendingRow", Nothing, Nothing, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
+                db.AddSelectParameter("VendingColumn", Nothing, Nothing, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
             Case DBFindEnum.ByVendingLocationIDList
                 db.AddSelectParameter("VendingLocationID", Value, clDatabase.SearchParameter.ParamTestEnum.InList)
-                db.AddSelectParameter("VendingRow", Nothing, Nothing, clDatabase.SearchParameter.OrderCriteriaEnum.ASC)
-                db.AddSelectParameter("VendingColumn", Nothing, Nothing, clDatabase.SearchParameter.OrderCriteriaEnum.ASC)
+                db.AddSelectParameter("VendingRow", Nothing, Nothing, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
+                db.AddSelectParameter("VendingColumn", Nothing, Nothing, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
             ' An unsupported find type throws before any query runs.
             Case Else
                 Throw New NotImplementedException(DBFindType.ToString)

@@ -1,5 +1,5 @@
 Public Class VendingLocationList
-    Inherits clDatabase.TableCollectionBase(Of VendingLocation)
+    Inherits TableCollectionBase(Of VendingLocation)
 
     Public Sub New()
         MyBase.New()
@@ -50,41 +50,41 @@ Public Class VendingLocationList
 
             Case DBFindEnum.ByVendingLocationID
                 ' Only the id and GUID searches use Value. The other search types ignore it.
-                MyDatabase.AddSelectParameter("VendingLocationID", Value, clDatabase.SearchParameter.ParamTestEnum.EqualTo)
+                MyDatabase.AddSelectParameter("VendingLocationID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
             Case DBFindEnum.ByVendingLocationIDList
                 MyDatabase.AddSelectParameter("VendingLocationID", Value, clDatabase.SearchParameter.ParamTestEnum.InList)
 
             Case DBFindEnum.ByGUIDRef
-                MyDatabase.AddSelectParameter("GUIDReference", Value, clDatabase.SearchParameter.ParamTestEnum.EqualTo)
+                MyDatabase.AddSelectParameter("GUIDReference", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
             Case DBFindEnum.All
                 ' Parameters tested with None only set the ordering. Here inactive rows sort
                 ' before active ones, then by name.
-                MyDatabase.AddSelectParameter("IsActive", Nothing, clDatabase.SearchParameter.ParamTestEnum.None, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
-                MyDatabase.AddSelectParameter("LocationName", Nothing, clDatabase.SearchParameter.ParamTestEnum.None, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
+                MyDatabase.AddSelectParameter("IsActive", Nothing, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
+                MyDatabase.AddSelectParameter("LocationName", Nothing, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
             Case DBFindEnum.AllOffsite
-                MyDatabase.AddSelectParameter("IsOnsite", False, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
-                MyDatabase.AddSelectParameter("IsActive", Nothing, clDatabase.SearchParameter.ParamTestEnum.None, clDatabase.SearchParameter.OrderCriteriaEnum.Descending)
-                MyDatabase.AddSelectParameter("LocationName", Nothing, clDatabase.SearchParameter.ParamTestEnum.None, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
-                MyDatabase.AddSelectParameter("LastEditDate", Nothing, clDatabase.SearchParameter.ParamTestEnum.None, clDatabase.SearchParameter.OrderCriteriaEnum.Descending)
+                MyDatabase.AddSelectParameter("IsOnsite", False, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
+                MyDatabase.AddSelectParameter("IsActive", Nothing, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Descending)
+                MyDatabase.AddSelectParameter("LocationName", Nothing, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
+                MyDatabase.AddSelectParameter("LastEditDate", Nothing, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Descending)
             Case DBFindEnum.AllOnsite
-                MyDatabase.AddSelectParameter("IsOnsite", True, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
-                MyDatabase.AddSelectParameter("IsActive", Nothing, clDatabase.SearchParameter.ParamTestEnum.None, clDatabase.SearchParameter.OrderCriteriaEnum.Descending)
-                MyDatabase.AddSelectParameter("LocationName", Nothing, clDatabase.SearchParameter.ParamTestEnum.None, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
-                MyDatabase.AddSelectParameter("LastEditDate", Nothing, clDatabase.SearchParameter.ParamTestEnum.None, clDatabase.SearchParameter.OrderCriteriaEnum.Descending)
+                MyDatabase.AddSelectParameter("IsOnsite", True, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
+                MyDatabase.AddSelectParameter("IsActive", Nothing, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Descending)
+                MyDatabase.AddSelectParameter("LocationName", Nothing, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
+                MyDatabase.AddSelectParameter("LastEditDate", Nothing, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Descending)
 
             Case DBFindEnum.AllActive
-                MyDatabase.AddSelectParameter("IsActive", True, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
-                MyDatabase.AddSelectParameter("LocationName", Nothing, clDatabase.SearchParameter.ParamTestEnum.None, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
+                MyDatabase.AddSelectParameter("IsActive", True, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
+                MyDatabase.AddSelectParameter("LocationName", Nothing, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
             Case DBFindEnum.AllActiveOffsite
-                MyDatabase.AddSelectParameter("IsActive", True, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
-                MyDatabase.AddSelectParameter("IsOnsite", False, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
-                MyDatabase.AddSelectParameter("LocationName", Nothing, clDatabase.SearchParameter.ParamTestEnum.None, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
+                MyDatabase.AddSelectParameter("IsActive", True, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
+                MyDatabase.AddSelectParameter("IsOnsite", False, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
+                MyDatabase.AddSelectParameter("LocationName", Nothing, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
             Case DBFindEnum.AllActiveOnsite
-                MyDatabase.AddSelectParameter("IsActive", True, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
-                MyDatabase.AddSelectParameter("IsOnsite", True, clDatabase.SearchParameter.ParamTestEnum.EqualTo, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
-                MyDatabase.AddSelectParameter("LocationName", Nothing, clDatabase.SearchParameter.ParamTestEnum.None, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
+                MyDatabase.AddSelectParameter("IsActive", True, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
+                MyDatabase.AddSelectParameter("IsOnsite", True, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
+                MyDatabase.AddSelectParameter("LocationName", Nothing, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
 
         End Select
 

@@ -76,40 +76,40 @@ Public Class VendingMachineList
 
         Select Case DBFindType
             Case DBFindEnum.ByVendingMachineID
-                db.AddSelectParameter("VendingMachineID", Value, SearchParameter.ParamTestEnum.EqualTo, SearchParameter.OrderCriteriaEnum.None, False, 0L)
+                db.AddSelectParameter("VendingMachineID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0L)
             Case DBFindEnum.ByVendingMachineIDList
                 ' For an InList test, Value holds the whole ID list rather than a single ID.
                 db.AddSelectParameter("VendingMachineID", Value, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None, False, 0L)
             Case DBFindEnum.ByMachineGUID
-                db.AddSelectParameter("GUIDReference", Value, SearchParameter.ParamTestEnum.EqualTo, SearchParameter.OrderCriteriaEnum.None, False, 0L)
+                db.AddSelectParameter("GUIDReference", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0L)
             Case DBFindEnum.ByCustomerID
-                db.AddSelectParameter("CustomerID", Value, SearchParameter.ParamTestEnum.EqualTo, SearchParameter.OrderCriteriaEnum.None, False, 0L)
+                db.AddSelectParameter("CustomerID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0L)
                 ' An empty value with test None only adds an ascending sort on MachineName and no
                 ' filter.
-                db.AddSelectParameter("MachineName", "", SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending, False, 0L)
+                db.AddSelectParameter("MachineName", "", SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, 0L)
             Case DBFindEnum.ActiveByCustomerID
-                db.AddSelectParameter("CustomerID", Value, SearchParameter.ParamTestEnum.EqualTo, SearchParameter.OrderCriteriaEnum.None, False, 0L)
-                db.AddSelectParameter("IsActive", True, SearchParameter.ParamTestEnum.EqualTo, SearchParameter.OrderCriteriaEnum.None, False, 0L)
-                db.AddSelectParameter("MachineName", "", SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending, False, 0L)
+                db.AddSelectParameter("CustomerID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0L)
+                db.AddSelectParameter("IsActive", True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0L)
+                db.AddSelectParameter("MachineName", "", SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, 0L)
             Case DBFindEnum.ActiveByPricelistID
-                db.AddSelectParameter("PricelistID", Value, SearchParameter.ParamTestEnum.EqualTo, SearchParameter.OrderCriteriaEnum.None, False, 0L)
-                db.AddSelectParameter("IsActive", True, SearchParameter.ParamTestEnum.EqualTo, SearchParameter.OrderCriteriaEnum.None, False, 0L)
-                db.AddSelectParameter("MachineName", "", SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending, False, 0L)
+                db.AddSelectParameter("PricelistID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0L)
+                db.AddSelectParameter("IsActive", True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0L)
+                db.AddSelectParameter("MachineName", "", SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, 0L)
             Case DBFindEnum.ActiveByVendingLocationID
-                db.AddSelectParameter("VendingLocationID", Value, SearchParameter.ParamTestEnum.EqualTo, SearchParameter.OrderCriteriaEnum.None, False, 0L)
-                db.AddSelectParameter("IsActive", True, SearchParameter.ParamTestEnum.EqualTo, SearchParameter.OrderCriteriaEnum.None, False, 0L)
+                db.AddSelectParameter("VendingLocationID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0L)
+                db.AddSelectParameter("IsActive", True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0L)
             Case DBFindEnum.ActiveOnsite
-                db.AddSelectParameter("IsActive", True, SearchParameter.ParamTestEnum.EqualTo, SearchParameter.OrderCriteriaEnum.None, False, 0L)
-                db.AddSelectParameter("IsOnsite", True, SearchParameter.ParamTestEnum.EqualTo, SearchParameter.OrderCriteriaEnum.None, False, 0L)
+                db.AddSelectParameter("IsActive", True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0L)
+                db.AddSelectParameter("IsOnsite", True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0L)
             Case DBFindEnum.ActiveOffsite
-                db.AddSelectParameter("IsActive", True, SearchParameter.ParamTestEnum.EqualTo, SearchParameter.OrderCriteriaEnum.None, False, 0L)
-                db.AddSelectParameter("IsOnsite", False, SearchParameter.ParamTestEnum.EqualTo, SearchParameter.OrderCriteriaEnum.None, False, 0L)
+                db.AddSelectParameter("IsActive", True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0L)
+                db.AddSelectParameter("IsOnsite", False, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0L)
             Case DBFindEnum.AllActive
                 ' AllActive both filters on IsActive and sorts on it in descending order.
-                db.AddSelectParameter("IsActive", True, SearchParameter.ParamTestEnum.EqualTo, SearchParameter.OrderCriteriaEnum.Descending, False, 0L)
-                db.AddSelectParameter("MachineName", "", SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending, False, 0L)
+                db.AddSelectParameter("IsActive", True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Descending, False, 0L)
+                db.AddSelectParameter("MachineName", "", SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, 0L)
             Case DBFindEnum.All
-                db.AddSelectParameter("MachineName", "", SearchParameter.ParamTestEnum.None, SearchParameter.OrderCriteriaEnum.Ascending, False, 0L)
+                db.AddSelectParameter("MachineName", "", SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, 0L)
             ' Any member added to DBFindEnum needs a case here, or the call throws
             ' NotImplementedException.
             Case Else
@@ -210,7 +210,7 @@ Public Class VendingMachineList
 
 #Region " Overrides "
 
-    Default Protected Overrides ReadOnly Property ChildItem(index As Integer) As Object
+    Protected Overrides ReadOnly Property ChildItem(index As Integer) As Object
         Get
             Return Item(index)
         End Get

@@ -56,13 +56,13 @@ Public Class VendorDetailList
 
     Select Case Type
       Case DBFindEnum.ByID
-        oData.DBSelectQuery(True, _ds, oAdapter, "DetailID", Value, SearchParameter.ParamTestEnum.EqualTo)
+        oData.DBSelectQuery(True, _ds, oAdapter, "DetailID", Value, SearchParameter.ParamTestEnum.Equal)
 
       Case DBFindEnum.All
         oData.DBSelectQuery(True, _ds, oAdapter, "DetailID", CType("0", String), SearchParameter.ParamTestEnum.GreaterThan)
 
       Case DBFindEnum.ByEntityID
-        oData.DBSelectQuery(True, _ds, oAdapter, "EntityID", Value, SearchParameter.ParamTestEnum.EqualTo)
+        oData.DBSelectQuery(True, _ds, oAdapter, "EntityID", Value, SearchParameter.ParamTestEnum.Equal)
 
     End Select
 

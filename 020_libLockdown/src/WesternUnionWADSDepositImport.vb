@@ -56,19 +56,19 @@ Public Class WesternUnionWADSDepositImport
     Protected Overrides Function BeforeImport() As String
         _RestrictionCheck = New RestrictionCheck
 
-        If UserOptions.PrimaryResidentRestriction("") <> 0 Then
-            _PrimaryRestrictionsList.dbfind(RestrictionList.DBFindEnum.ByID, UserOptions.PrimaryResidentRestriction(""))
+        If GlobalSettings.UserOptions.PrimaryResidentRestriction("") <> 0 Then
+            _PrimaryRestrictionsList.dbfind(RestrictionList.DBFindEnum.ByID, GlobalSettings.UserOptions.PrimaryResidentRestriction(""))
         End If
 
         If _PrimaryRestrictionsList.Count > 0 Then
             ' With a primary restriction configured, only residents matching it are loaded. Any
             ' other resident comes back as Account Not Found.
-            _Residents.DBFindByRestriction(False, FinancialEntityList.DBFindEnum.All, FinancialEntity.EntityGroupEnum.Resident, Nothing, Nothing, _PrimaryRestrictionsList, clDatabase.SearchParameterGroup.LogicalOperationEnum.restAnd)
+            _Residents.DBFindByRestriction(False, FinancialEntityList.DBFindEnum.All, FinancialEntity.EntityGroupEnum.Resident, Nothing, Nothing, _PrimaryRestrictionsList, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
         Else
             _Residents.DBFind(False, FinancialEntityList.DBFindEnum.All, FinancialEntity.EntityGroupEnum.Resident)
         End If
 
-        _WesternUnionIOFund = SiteFunds.Find(UserOptions.WesternUnionResidentIOFund(""))
+        _WesternUnionIOFund = GlobalSettings.SiteFunds.Find(GlobalSettings.UserOptions.WesternUnionResidentIOFund(""))
 
         If IsNothing(_WesternUnionIOFund) Then
             Throw New Exception("Western Union Deposit Fund not set.")
@@ -89,7 +89,7 @@ Public Class WesternUnionWADSDepositImport
             If Not IsNothing(Entity) Then
 
                 ' Exit Try leaves before JoinTransaction, so a rejected line opens no transaction.
-                If Not Entity.IsActive AndAlso Not UserOptions.WesternUnionResidentIOAllowDepositToClosedAccounts("") Then
+                If Not Entity.IsActive AndAlso Not GlobalSettings.UserOptions.WesternUnionResidentIOAllowDepositToClosedAccounts("") Then
                     AddFailLine(Line, FailReasonsEnum.AccountClosed)
                     Exit Try
                 End If
@@ -112,7 +112,7 @@ Public Class WesternUnionWADSDepositImport
                 Next
 
                 If OKToInsertTouch Then
-                    Database.JoinTransaction()
+                    GlobalSettings.Database.JoinTransaction()
 
                     Dim MainTransRef As Long
                     Dim FeeTransRef As Integer
@@ -127,11 +127,11 @@ Public Class WesternUnionWADSDepositImport
                         ' gives 2550.
                         Dim MainAmount As Long = import.Amount * 100
 
-                        If UserOptions.WesternUnionResidentIOFeeFundID("") > 0 AndAlso UserOptions.WesternUnionResidentIOFeeAmount("") > 0 Then
+                        If GlobalSettings.UserOptions.WesternUnionResidentIOFeeFundID("") > 0 AndAlso GlobalSettings.UserOptions.WesternUnionResidentIOFeeAmount("") > 0 Then
                             Dim MainTrans As Transaction
                             Dim transList = New TransactionList
-                            Dim FeeAmount As Integer = UserOptions.WesternUnionResidentIOFeeAmount("")
-                            Dim FeeEntity = SiteFunds.Find(UserOptions.WesternUnionResidentIOFeeFundID(""))
+                            Dim FeeAmount As Integer = GlobalSettings.UserOptions.WesternUnionResidentIOFeeAmount("")
+                            Dim FeeEntity = GlobalSettings.SiteFunds.Find(GlobalSettings.UserOptions.WesternUnionResidentIOFeeFundID(""))
 
                             ' The fee never exceeds the deposit. A 300-cent fee on a 200-cent
                             ' deposit posts 0 to the resident and 200 as the fee.
@@ -167,7 +167,7 @@ Public Class WesternUnionWADSDepositImport
 
                     End If
 
-                    Database.CommitTransaction()
+                    GlobalSettings.Database.CommitTransaction()
                 End If
             Else
                 AddFailLine(Line, FailReasonsEnum.AccountNotFound)
@@ -177,7 +177,7 @@ Public Class WesternUnionWADSDepositImport
             ' as "Account Not Found". It is logged but not rethrown, so the next line is still
             ' processed.
             AddFailLine(Line, FailReasonsEnum.AccountNotFound)
-            Database.RollbackTransaction()
+            GlobalSettings.Database.RollbackTransaction()
             EventLogEntry(Me.GetType, "Failed to process import line " & LineNumber & " in Western Union WADS Deposit Interface" & vbCrLf & ex.ToString, EventLogType.Error)
         End Try
     End Function
@@ -214,7 +214,7 @@ Public Class WesternUnionWADSDepositImport
         Try
             If _FailedLines.Length > 0 Then
                 Dim FailureExport As New WesternUnionWADSDepositImport
-                Dim ExportDir = New System.IO.DirectoryInfo(IO.Path.Combine(UserOptions.WesternUnionResidentIOPath(""), "WADSFailures"))
+                Dim ExportDir = New System.IO.DirectoryInfo(IO.Path.Combine(GlobalSettings.UserOptions.WesternUnionResidentIOPath(""), "WADSFailures"))
                 If Not ExportDir.Exists Then ExportDir.Create()
 
                 FailureExport.FileName = ExportDir.FullName & "\WADSFailedDepositExport" & DateNow.ToString("MMddyyyyhhmmss") & ".csv"

@@ -18,10 +18,10 @@ Public Class WorkSignoutsList
 
         ' These parameters are queued on the shared database object. They only take effect when
         ' the three-argument DBFind below runs the query.
-        If UserID > 0 Then database.AddSelectParameter("UserID", UserID, clDatabase.SearchParameter.ParamTestEnum.EqualTo)
+        If UserID > 0 Then database.AddSelectParameter("UserID", UserID, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
-        database.AddSelectParameter("DateOut", EndDate, clDatabase.SearchParameter.ParamTestEnum.Less_Than_equal)
-        database.AddSelectParameter("DateOut", StartDate, clDatabase.SearchParameter.ParamTestEnum.Greater_Than_equal)
+        database.AddSelectParameter("DateOut", EndDate, clDatabase.SearchParameter.ParamTestEnum.LessThanOrEqual)
+        database.AddSelectParameter("DateOut", StartDate, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual)
 
         DBFind(ClearRecords, type, Value)
     End Sub
@@ -30,20 +30,20 @@ Public Class WorkSignoutsList
         Dim database As clDatabase.Database = GlobalSettings.Database
 
         If Paid = True Then
-            database.AddSelectParameter("BillTransactionID", 0, clDatabase.SearchParameter.ParamTestEnum.Greater_Than_equal)
+            database.AddSelectParameter("BillTransactionID", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual)
         Else
             ' Unpaid means no transaction has been linked yet.
-            database.AddSelectParameter("BillTransactionID", 0, clDatabase.SearchParameter.ParamTestEnum.EqualTo)
+            database.AddSelectParameter("BillTransactionID", 0, clDatabase.SearchParameter.ParamTestEnum.Equal)
         End If
 
-        If UserID > 0 Then database.AddSelectParameter("UserID", UserID, clDatabase.SearchParameter.ParamTestEnum.EqualTo)
+        If UserID > 0 Then database.AddSelectParameter("UserID", UserID, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
         database.AddJoinParameter("WorkSignouts.EntityID", "Entities.EntityID")
-        database.AddSelectParameter("Entities.LastName", 0, clDatabase.SearchParameter.ParamTestEnum.na, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
+        database.AddSelectParameter("Entities.LastName", 0, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
         ' The end bound is widened by one day so sign-outs later on the end date are included. The
         ' overload without Paid uses EndDate as given.
-        database.AddSelectParameter("DateOut", EndDate.AddDays(1), clDatabase.SearchParameter.ParamTestEnum.Less_Than_equal)
-        database.AddSelectParameter("DateOut", StartDate, clDatabase.SearchParameter.ParamTestEnum.Greater_Than_equal)
+        database.AddSelectParameter("DateOut", EndDate.AddDays(1), clDatabase.SearchParameter.ParamTestEnum.LessThanOrEqual)
+        database.AddSelectParameter("DateOut", StartDate, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual)
 
         DBFind(ClearRecords, type, Value)
     End Sub
@@ -91,23 +91,23 @@ Public Class WorkSignoutsList
 
         Select Case Type
             Case DBFindEnum.ByWorkSignoutID
-                database.DBSelectQuery(ClearRecords, _ds, adapter, "WorkSignoutID", Value, clDatabase.SearchParameter.ParamTestEnum.EqualTo)
+                database.DBSelectQuery(ClearRecords, _ds, adapter, "WorkSignoutID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
             Case DBFindEnum.ByEntityID
-                database.AddSelectParameter("EntityID", Value, clDatabase.SearchParameter.ParamTestEnum.EqualTo)
+                database.AddSelectParameter("EntityID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 database.DBSelectQuery(ClearRecords, _ds, adapter)
             Case DBFindEnum.ByEntityIDUnpaid
-                database.AddSelectParameter("Worksignouts.EntityID", Value, clDatabase.SearchParameter.ParamTestEnum.EqualTo)
+                database.AddSelectParameter("Worksignouts.EntityID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 ' A BillTransactionID of 0 marks a sign-out not yet paid. Results are ordered
                 ' oldest DateOut first.
-                database.AddSelectParameter("BillTransactionID", 0, clDatabase.SearchParameter.ParamTestEnum.EqualTo)
-                database.AddSelectParameter("DateOut", 0, clDatabase.SearchParameter.ParamTestEnum.na, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
+                database.AddSelectParameter("BillTransactionID", 0, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                database.AddSelectParameter("DateOut", 0, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
                 database.DBSelectQuery(ClearRecords, _ds, adapter)
             Case DBFindEnum.ByBillTransactionID
-                database.AddSelectParameter("BillTransactionID", Value, clDatabase.SearchParameter.ParamTestEnum.EqualTo)
+                database.AddSelectParameter("BillTransactionID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 database.DBSelectQuery(ClearRecords, _ds, adapter)
             Case DBFindEnum.All
                 ' WorkSignoutID greater than 0 matches every stored row.
-                database.DBSelectQuery(ClearRecords, _ds, adapter, "WorkSignoutID", "0", clDatabase.SearchParameter.ParamTestEnum.Greater_Than)
+                database.DBSelectQuery(ClearRecords, _ds, adapter, "WorkSignoutID", "0", clDatabase.SearchParameter.ParamTestEnum.GreaterThan)
         End Select
 
     End Function

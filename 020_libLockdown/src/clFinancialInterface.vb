@@ -99,8 +99,8 @@ Public Class FinancialInterfaceDetailList
 
         _iCurrentRow = 0
 
-        db.AddSelectParameter("AttemptDate", StartDate, SearchParameter.ParamTestEnum.GreaterThanToDate, SearchParameter.OrderCriteriaEnum.Ascending)
-        db.AddSelectParameter("AttemptDate", EndDate, SearchParameter.ParamTestEnum.LessThanToDate)
+        db.AddSelectParameter("AttemptDate", StartDate, SearchParameter.ParamTestEnum.GreaterThanOrEqual, SearchParameter.OrderCriteriaEnum.Ascending)
+        db.AddSelectParameter("AttemptDate", EndDate, SearchParameter.ParamTestEnum.LessThanOrEqual)
         DBFind(ClearRecords, Type, Value)
     End Function
 
@@ -455,13 +455,13 @@ Public Class FinancialInterfaceList
             Case DBFindEnum.IncompleteByFacilityID
                 db.AddSelectParameter("IsComplete", False)
                 db.AddSelectParameter("FacilityID", Value)
-                db.AddSelectParameter("DateCreated", StartDate, SearchParameter.ParamTestEnum.GreaterThanToDate, SearchParameter.OrderCriteriaEnum.Descending)
-                db.AddSelectParameter("DateCreated", EndDate, SearchParameter.ParamTestEnum.LessThanToDate)
+                db.AddSelectParameter("DateCreated", StartDate, SearchParameter.ParamTestEnum.GreaterThanOrEqual, SearchParameter.OrderCriteriaEnum.Descending)
+                db.AddSelectParameter("DateCreated", EndDate, SearchParameter.ParamTestEnum.LessThanOrEqual)
             ' Any type other than IncompleteByFacilityID still gets the date range, plus whatever
             ' the inner DBFind adds for that type.
             Case Else
-                db.AddSelectParameter("DateCreated", StartDate, SearchParameter.ParamTestEnum.GreaterThanToDate, SearchParameter.OrderCriteriaEnum.Descending)
-                db.AddSelectParameter("DateCreated", EndDate, SearchParameter.ParamTestEnum.LessThanToDate)
+                db.AddSelectParameter("DateCreated", StartDate, SearchParameter.ParamTestEnum.GreaterThanOrEqual, SearchParameter.OrderCriteriaEnum.Descending)
+                db.AddSelectParameter("DateCreated", EndDate, SearchParameter.ParamTestEnum.LessThanOrEqual)
         End Select
 
         DBFind(ClearRecords, Type, Value)

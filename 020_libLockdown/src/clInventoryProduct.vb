@@ -624,14 +624,14 @@ Public Class InventoryProductList
 
         Select Case type
             Case DBFindEnum.ByInventoryAndProductID
-                db.AddSelectParameter("InventoryID", Value1, SearchParameter.ParamTestEnum.EqualTo)
-                db.AddSelectParameter("ProductID", Value2, SearchParameter.ParamTestEnum.EqualTo)
+                db.AddSelectParameter("InventoryID", Value1, SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("ProductID", Value2, SearchParameter.ParamTestEnum.Equal)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.ByInventoryIDAndProductIDInList
                 ' Value1 is the product ID list and Value2 the inventory ID. This is the
                 ' reverse of the order used by ByInventoryAndProductID above.
-                db.AddSelectParameter("ProductID", Value1, SearchParameter.ParamTestEnum.In)
-                db.AddSelectParameter("InventoryID", Value2, SearchParameter.ParamTestEnum.EqualTo)
+                db.AddSelectParameter("ProductID", Value1, SearchParameter.ParamTestEnum.InList)
+                db.AddSelectParameter("InventoryID", Value2, SearchParameter.ParamTestEnum.Equal)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case Else
                 DBFind(ClearRecords, type, Value1)
@@ -651,20 +651,20 @@ Public Class InventoryProductList
             Case DBFindEnum.All
                 ' "All" is expressed as InventoryProductID >= 0, so rows with negative,
                 ' not-yet-saved keys are never returned.
-                db.DBSelectQuery(ClearRecords, _ds, da, "InventoryProductID", 0, SearchParameter.ParamTestEnum.GreaterThanOrEgualTo)
+                db.DBSelectQuery(ClearRecords, _ds, da, "InventoryProductID", 0, SearchParameter.ParamTestEnum.GreaterThanOrEqual)
             Case DBFindEnum.ByProductID
-                db.DBSelectQuery(ClearRecords, _ds, da, "ProductID", Value, SearchParameter.ParamTestEnum.EqualTo)
+                db.DBSelectQuery(ClearRecords, _ds, da, "ProductID", Value, SearchParameter.ParamTestEnum.Equal)
             Case DBFindEnum.ByInventoryID
-                db.DBSelectQuery(ClearRecords, _ds, da, "InventoryID", Value, SearchParameter.ParamTestEnum.EqualTo)
+                db.DBSelectQuery(ClearRecords, _ds, da, "InventoryID", Value, SearchParameter.ParamTestEnum.Equal)
             Case DBFindEnum.ByInventoryIDInList
-                db.DBSelectQuery(ClearRecords, _ds, da, "InventoryID", Value, SearchParameter.ParamTestEnum.In)
+                db.DBSelectQuery(ClearRecords, _ds, da, "InventoryID", Value, SearchParameter.ParamTestEnum.InList)
             Case DBFindEnum.AllByPropertyGroupID
-                db.AddSelectParameter("PropertyGroupID", Value, SearchParameter.ParamTestEnum.EqualTo)
+                db.AddSelectParameter("PropertyGroupID", Value, SearchParameter.ParamTestEnum.Equal)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.ByActiveProductsSoldByPriceListID
                 ' Value is forced to a whole number before it is put into the SQL text. For
                 ' example, Val("12abc") gives 12, and non-numeric text gives 0.
-                db.AddSelectParameter(" InventoryProducts.ProductID IN (Select ProductID FROM ProductPricing WHERE PriceListID = " & CLng(Val(CStr(Value))) & " AND (IsActive = 1 or IsActiveWeb = 1))", 0, SearchParameter.ParamTestEnum.Bit)
+                db.AddSelectParameter(" InventoryProducts.ProductID IN (Select ProductID FROM ProductPricing WHERE PriceListID = " & CLng(Val(CStr(Value))) & " AND (IsActive = 1 or IsActiveWeb = 1))", 0, SearchParameter.ParamTestEnum.Passthrough)
                 db.DBSelectQuery(ClearRecords, _ds, da)
         End Select
 
@@ -676,7 +676,7 @@ Public Class InventoryProductList
             Case MultiParameterDBFindEnum.ByInventoryAndProductIDs
                 ' Queues the InventoryID condition, then hands off to the ByProductID query
                 ' with Value2.
-                Globals.GlobalSettings.Database.AddSelectParameter("InventoryID", Value1, SearchParameter.ParamTestEnum.EqualTo)
+                Globals.GlobalSettings.Database.AddSelectParameter("InventoryID", Value1, SearchParameter.ParamTestEnum.Equal)
                 DBFind(ClearRecords, DBFindEnum.ByProductID, Value2)
             Case Else
                 Throw New Exception("Unhandled multiple parameter query")

@@ -214,9 +214,9 @@ Public Class Site
 
         db = GlobalSettings.SiteDatabase
 
-        SettingValue = GlobalSettings.SiteRegistry.GetSettingDBSafe(Registry.SiteRegKeys.LastSiteCode, "0", db)
+        SettingValue = GlobalSettings.SiteRegistry.GetSettingDBSafe(RegKey.LastSiteCode, "0", db)
         SettingValue += 1
-        GlobalSettings.SiteRegistry.SaveSettingDBSafe(Registry.SiteRegKeys.LastSiteCode, SettingValue.ToString, (SettingValue - 1).ToString, db, False)
+        GlobalSettings.SiteRegistry.SaveSettingDBSafe(RegKey.LastSiteCode, SettingValue.ToString, (SettingValue - 1).ToString, db, False)
 
         _row.Code = SettingValue
 
@@ -280,7 +280,7 @@ Public Class Site
         Dim ldfFile = New FileInfo(System.Environment.CurrentDirectory & "\PelnoLioBlank.ldf")
         ldfFile.CopyTo(TargetSqlDBPath & "\" & DBFileName & ".ldf", False)
 
-        targetDB = New Database(DataProviderType.SqlServer, GlobalSettings.StationConfig(""))
+        targetDB = New Database(DataProviderType.SQLSERVER, GlobalSettings.StationConfig.DBConnectString(""))
 
         targetDB.Attach(DBFileName, GlobalSettings.StationConfig.ServerDatabaseFolder & "\" & DBFileName & ".mdf", GlobalSettings.StationConfig.ServerDatabaseFolder & "\" & DBFileName & ".ldf")
 
@@ -532,11 +532,11 @@ Public Class SiteList
             Case DBFindEnum.ByID
                 db.DBSelectQuery(True, CType(_ds, DataSet), CType(da, SqlDataAdapter), "SiteID", Value)
             Case DBFindEnum.All
-                db.DBSelectQuery(True, CType(_ds, DataSet), CType(da, SqlDataAdapter), "SiteID", "0", ParamTestEnum.ptGreaterThan)
+                db.DBSelectQuery(True, CType(_ds, DataSet), CType(da, SqlDataAdapter), "SiteID", "0", ParamTestEnum.GreaterThan)
             Case DBFindEnum.AllActive
-                db.AddSelectParameter("SiteID", 0, ParamTestEnum.ptGreaterThan)
+                db.AddSelectParameter("SiteID", 0, ParamTestEnum.GreaterThan)
                 db.AddSelectParameter("IsActive", 1)
-                db.AddSelectParameter("Name", 0, ParamTestEnum.ptNone, OrderCriteriaEnum.ocAscending)
+                db.AddSelectParameter("Name", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Ascending)
                 db.DBSelectQuery(True, CType(_ds, DataSet), CType(da, SqlDataAdapter))
             Case DBFindEnum.ByName
                 db.DBSelectQuery(True, CType(_ds, DataSet), CType(da, SqlDataAdapter), "Name", Value)
@@ -675,80 +675,80 @@ Public Class SiteOptions
 
     Property DefaultSiteID() As Long
         Get
-            Return CLng(GlobalSettings.SiteRegistry.GetSettingDB(Registry.SiteRegKeys.DefaultSiteID, 1, GlobalSettings.SiteDatabase))
+            Return CLng(GlobalSettings.SiteRegistry.GetSettingDB(RegKey.DefaultSiteID, 1, GlobalSettings.SiteDatabase))
         End Get
         Set(ByVal Value As Long)
-            GlobalSettings.SiteRegistry.SaveSettingDB(Registry.SiteRegKeys.DefaultSiteID, Value.ToString, 0, 0, 0, True, True, GlobalSettings.SiteDatabase)
+            GlobalSettings.SiteRegistry.SaveSettingDB(RegKey.DefaultSiteID, Value.ToString, 0, 0, 0, True, True, GlobalSettings.SiteDatabase)
         End Set
     End Property
 
     Public Property DBBackupPath() As String
         Get
-            Return GlobalSettings.SiteRegistry.GetSettingDB(Registry.SiteRegKeys.DBBackupPath, "C:\", GlobalSettings.SiteDatabase)
+            Return GlobalSettings.SiteRegistry.GetSettingDB(RegKey.DBBackupPath, "C:\", GlobalSettings.SiteDatabase)
         End Get
         Set(ByVal value As String)
-            GlobalSettings.SiteRegistry.SaveSettingDB(Registry.SiteRegKeys.DBBackupPath, value.ToString, 0, 0, 0, True, True, GlobalSettings.SiteDatabase)
+            GlobalSettings.SiteRegistry.SaveSettingDB(RegKey.DBBackupPath, value.ToString, 0, 0, 0, True, True, GlobalSettings.SiteDatabase)
         End Set
     End Property
 
     Public Property DBOffsiteBackupPath() As String
         Get
-            Return GlobalSettings.SiteRegistry.GetSettingDB(Registry.SiteRegKeys.DBOffsiteBackupPath, "C:\Lockdown\OffsiteDatabaseBackups\", GlobalSettings.SiteDatabase)
+            Return GlobalSettings.SiteRegistry.GetSettingDB(RegKey.DBOffsiteBackupPath, "C:\Lockdown\OffsiteDatabaseBackups\", GlobalSettings.SiteDatabase)
         End Get
         Set(ByVal value As String)
-            GlobalSettings.SiteRegistry.SaveSettingDB(Registry.SiteRegKeys.DBOffsiteBackupPath, value.ToString, 0, 0, 0, True, True, GlobalSettings.SiteDatabase)
+            GlobalSettings.SiteRegistry.SaveSettingDB(RegKey.DBOffsiteBackupPath, value.ToString, 0, 0, 0, True, True, GlobalSettings.SiteDatabase)
         End Set
     End Property
 
     Property IgnoreBackupOnUpdate() As Boolean
         Get
-            Return GlobalSettings.SiteRegistry.GetSettingDB(Registry.SiteRegKeys.IgnoreBackupOnUpdate, False, GlobalSettings.SiteDatabase)
+            Return GlobalSettings.SiteRegistry.GetSettingDB(RegKey.IgnoreBackupOnUpdate, False, GlobalSettings.SiteDatabase)
         End Get
         Set(ByVal Value As Boolean)
-            GlobalSettings.SiteRegistry.SaveSettingDB(Registry.SiteRegKeys.IgnoreBackupOnUpdate, Value, 0, 0, 0, True, True, GlobalSettings.SiteDatabase)
+            GlobalSettings.SiteRegistry.SaveSettingDB(RegKey.IgnoreBackupOnUpdate, Value, 0, 0, 0, True, True, GlobalSettings.SiteDatabase)
         End Set
     End Property
 
     Public Property SiteGUID() As String
         Get
-            Return GlobalSettings.SiteRegistry.GetSettingDB(Registry.SiteRegKeys.SiteGUID, "", GlobalSettings.SiteDatabase)
+            Return GlobalSettings.SiteRegistry.GetSettingDB(RegKey.SiteGUID, "", GlobalSettings.SiteDatabase)
         End Get
         Set(ByVal Value As String)
-            GlobalSettings.SiteRegistry.SaveSettingDB(Registry.SiteRegKeys.SiteGUID, Value.ToString, 0, 0, 0, True, True, GlobalSettings.SiteDatabase)
+            GlobalSettings.SiteRegistry.SaveSettingDB(RegKey.SiteGUID, Value.ToString, 0, 0, 0, True, True, GlobalSettings.SiteDatabase)
         End Set
     End Property
 
     Public Property SiteLicense() As String
         Get
-            Return GlobalSettings.SiteRegistry.GetSettingDB(Registry.SiteRegKeys.SiteLicense, "", GlobalSettings.SiteDatabase)
+            Return GlobalSettings.SiteRegistry.GetSettingDB(RegKey.SiteLicense, "", GlobalSettings.SiteDatabase)
         End Get
         Set(ByVal Value As String)
-            GlobalSettings.SiteRegistry.SaveSettingDB(Registry.SiteRegKeys.SiteLicense, Value.ToString, 0, 0, 0, True, True, GlobalSettings.SiteDatabase)
+            GlobalSettings.SiteRegistry.SaveSettingDB(RegKey.SiteLicense, Value.ToString, 0, 0, 0, True, True, GlobalSettings.SiteDatabase)
         End Set
     End Property
 
     Public Property ImpersonationUser() As String
         Get
-            Return GlobalSettings.SiteRegistry.GetSettingDB(Registry.SiteRegKeys.ImpersonUser, "", GlobalSettings.SiteDatabase)
+            Return GlobalSettings.SiteRegistry.GetSettingDB(RegKey.ImpersonUser, "", GlobalSettings.SiteDatabase)
         End Get
         Set(ByVal value As String)
-            GlobalSettings.SiteRegistry.SaveSettingDB(Registry.SiteRegKeys.ImpersonUser, value, 0, 0, 0, True, True, GlobalSettings.SiteDatabase)
+            GlobalSettings.SiteRegistry.SaveSettingDB(RegKey.ImpersonUser, value, 0, 0, 0, True, True, GlobalSettings.SiteDatabase)
         End Set
     End Property
 
     Public Property ImpersonationDomain() As String
         Get
-            Return GlobalSettings.SiteRegistry.GetSettingDB(Registry.SiteRegKeys.ImpersonDomain, ".", GlobalSettings.SiteDatabase)
+            Return GlobalSettings.SiteRegistry.GetSettingDB(RegKey.ImpersonDomain, ".", GlobalSettings.SiteDatabase)
         End Get
         Set(ByVal value As String)
-            GlobalSettings.SiteRegistry.SaveSettingDB(Registry.SiteRegKeys.ImpersonDomain, value, 0, 0, 0, True, True, GlobalSettings.SiteDatabase)
+            GlobalSettings.SiteRegistry.SaveSettingDB(RegKey.ImpersonDomain, value, 0, 0, 0, True, True, GlobalSettings.SiteDatabase)
         End Set
     End Property
 
     Public Property ImpersonationPassword() As String
         Get
             Dim Password As String
-            Password = GlobalSettings.SiteRegistry.GetSettingDB(Registry.SiteRegKeys.ImpersonPass, "", GlobalSettings.SiteDatabase)
+            Password = GlobalSettings.SiteRegistry.GetSettingDB(RegKey.ImpersonPass, "", GlobalSettings.SiteDatabase)
             If Password.Trim.Length > 0 Then
                 Return Encryption.Decrypt(Password)
             Else
@@ -759,50 +759,50 @@ Public Class SiteOptions
         Set(ByVal value As String)
             Dim EncPass As String
             EncPass = Encryption.Encrypt(value, "<impersonation-encryption-key>")
-            GlobalSettings.SiteRegistry.SaveSettingDB(Registry.SiteRegKeys.ImpersonPass, EncPass, 0, 0, 0, True, True, GlobalSettings.SiteDatabase)
+            GlobalSettings.SiteRegistry.SaveSettingDB(RegKey.ImpersonPass, EncPass, 0, 0, 0, True, True, GlobalSettings.SiteDatabase)
         End Set
     End Property
 
     Public Property ProxyServer() As String
         Get
-            Return GlobalSettings.SiteRegistry.GetSettingDB(Registry.SiteRegKeys.ProxyServer, "", GlobalSettings.SiteDatabase)
+            Return GlobalSettings.SiteRegistry.GetSettingDB(RegKey.ProxyServer, "", GlobalSettings.SiteDatabase)
         End Get
         Set(ByVal value As String)
-            GlobalSettings.SiteRegistry.SaveSettingDB(Registry.SiteRegKeys.ProxyServer, value, 0, 0, 0, True, True, GlobalSettings.SiteDatabase)
+            GlobalSettings.SiteRegistry.SaveSettingDB(RegKey.ProxyServer, value, 0, 0, 0, True, True, GlobalSettings.SiteDatabase)
         End Set
     End Property
 
     Public Property ProxyPort() As String
         Get
-            Return GlobalSettings.SiteRegistry.GetSettingDB(Registry.SiteRegKeys.ProxyPort, "", GlobalSettings.SiteDatabase)
+            Return GlobalSettings.SiteRegistry.GetSettingDB(RegKey.ProxyPort, "", GlobalSettings.SiteDatabase)
         End Get
         Set(ByVal value As String)
-            GlobalSettings.SiteRegistry.SaveSettingDB(Registry.SiteRegKeys.ProxyPort, value, 0, 0, 0, True, True, GlobalSettings.SiteDatabase)
+            GlobalSettings.SiteRegistry.SaveSettingDB(RegKey.ProxyPort, value, 0, 0, 0, True, True, GlobalSettings.SiteDatabase)
         End Set
     End Property
 
     Public Property ProxyUser() As String
         Get
-            Return GlobalSettings.SiteRegistry.GetSettingDB(Registry.SiteRegKeys.ProxyUser, "", GlobalSettings.SiteDatabase)
+            Return GlobalSettings.SiteRegistry.GetSettingDB(RegKey.ProxyUser, "", GlobalSettings.SiteDatabase)
         End Get
         Set(ByVal value As String)
-            GlobalSettings.SiteRegistry.SaveSettingDB(Registry.SiteRegKeys.ProxyUser, value, 0, 0, 0, True, True, GlobalSettings.SiteDatabase)
+            GlobalSettings.SiteRegistry.SaveSettingDB(RegKey.ProxyUser, value, 0, 0, 0, True, True, GlobalSettings.SiteDatabase)
         End Set
     End Property
 
     Public Property ProxyDomain() As String
         Get
-            Return GlobalSettings.SiteRegistry.GetSettingDB(Registry.SiteRegKeys.ProxyDomain, ".", GlobalSettings.SiteDatabase)
+            Return GlobalSettings.SiteRegistry.GetSettingDB(RegKey.ProxyDomain, ".", GlobalSettings.SiteDatabase)
         End Get
         Set(ByVal value As String)
-            GlobalSettings.SiteRegistry.SaveSettingDB(Registry.SiteRegKeys.ProxyDomain, value, 0, 0, 0, True, True, GlobalSettings.SiteDatabase)
+            GlobalSettings.SiteRegistry.SaveSettingDB(RegKey.ProxyDomain, value, 0, 0, 0, True, True, GlobalSettings.SiteDatabase)
         End Set
     End Property
 
     Public Property ProxyPassword() As String
         Get
             Dim Password As String
-            Password = GlobalSettings.SiteRegistry.GetSettingDB(Registry.SiteRegKeys.ProxyPass, "", GlobalSettings.SiteDatabase)
+            Password = GlobalSettings.SiteRegistry.GetSettingDB(RegKey.ProxyPass, "", GlobalSettings.SiteDatabase)
             If Password.Trim.Length > 0 Then
                 Return Encryption.Decrypt(Password)
             Else
@@ -813,25 +813,25 @@ Public Class SiteOptions
         Set(ByVal value As String)
             Dim EncPass As String
             EncPass = Encryption.Encrypt(value, "<proxy-encryption-key>")
-            GlobalSettings.SiteRegistry.SaveSettingDB(Registry.SiteRegKeys.ProxyPass, EncPass, 0, 0, 0, True, True, GlobalSettings.SiteDatabase)
+            GlobalSettings.SiteRegistry.SaveSettingDB(RegKey.ProxyPass, EncPass, 0, 0, 0, True, True, GlobalSettings.SiteDatabase)
         End Set
     End Property
 
     Public Property LastBackupDate() As Date
         Get
-            Return GlobalSettings.SiteRegistry.GetSettingDB(Registry.SiteRegKeys.LastBackupDate, "1/1/1900", GlobalSettings.SiteDatabase, False)
+            Return GlobalSettings.SiteRegistry.GetSettingDB(RegKey.LastBackupDate, "1/1/1900", GlobalSettings.SiteDatabase, False)
         End Get
         Set(ByVal value As Date)
-            GlobalSettings.SiteRegistry.SaveSettingDB(Registry.SiteRegKeys.LastBackupDate, value.ToString, 0, 0, 0, True, True, GlobalSettings.SiteDatabase, False)
+            GlobalSettings.SiteRegistry.SaveSettingDB(RegKey.LastBackupDate, value.ToString, 0, 0, 0, True, True, GlobalSettings.SiteDatabase, False)
         End Set
     End Property
 
     Public Property LastTransferDate() As Date
         Get
-            Return GlobalSettings.SiteRegistry.GetSettingDB(Registry.SiteRegKeys.LastTransferDate, "1/1/1900", GlobalSettings.SiteDatabase, False)
+            Return GlobalSettings.SiteRegistry.GetSettingDB(RegKey.LastTransferDate, "1/1/1900", GlobalSettings.SiteDatabase, False)
         End Get
         Set(ByVal value As Date)
-            GlobalSettings.SiteRegistry.SaveSettingDB(Registry.SiteRegKeys.LastTransferDate, value.ToString, 0, 0, 0, True, True, GlobalSettings.SiteDatabase, False)
+            GlobalSettings.SiteRegistry.SaveSettingDB(RegKey.LastTransferDate, value.ToString, 0, 0, 0, True, True, GlobalSettings.SiteDatabase, False)
         End Set
     End Property
 
@@ -848,19 +848,19 @@ Public Class SiteOptions
 
     Public Property ActiveDirectoryDomain() As String
         Get
-            Return GlobalSettings.SiteRegistry.GetSettingDB(Registry.SiteRegKeys.ActiveDirectoryDomain, "", GlobalSettings.SiteDatabase)
+            Return GlobalSettings.SiteRegistry.GetSettingDB(RegKey.ActiveDirectoryDomain, "", GlobalSettings.SiteDatabase)
         End Get
         Set(ByVal value As String)
-            GlobalSettings.SiteRegistry.SaveSettingDB(Registry.SiteRegKeys.ActiveDirectoryDomain, value, 0, 0, 0, True, True, GlobalSettings.SiteDatabase)
+            GlobalSettings.SiteRegistry.SaveSettingDB(RegKey.ActiveDirectoryDomain, value, 0, 0, 0, True, True, GlobalSettings.SiteDatabase)
         End Set
     End Property
 
     Public Property LogonType() As LogonTypes
         Get
-            Return CType(GlobalSettings.SiteRegistry.GetSettingDB(Registry.SiteRegKeys.LogonType, "0", GlobalSettings.SiteDatabase), LogonTypes)
+            Return CType(GlobalSettings.SiteRegistry.GetSettingDB(RegKey.LogonType, "0", GlobalSettings.SiteDatabase), LogonTypes)
         End Get
         Set(value As LogonTypes)
-            GlobalSettings.SiteRegistry.SaveSettingDB(Registry.SiteRegKeys.LogonType, value.ToString("D"), 0, 0, 0, True, True, GlobalSettings.SiteDatabase)
+            GlobalSettings.SiteRegistry.SaveSettingDB(RegKey.LogonType, value.ToString("D"), 0, 0, 0, True, True, GlobalSettings.SiteDatabase)
         End Set
     End Property
 

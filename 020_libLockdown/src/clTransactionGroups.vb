@@ -443,7 +443,7 @@ Public Class TransactionGroupList
             Case DBFindEnum.ByTypeNOTTransactionGroupIDAndActive
                 db.AddSelectParameter("Type", Value)
                 ' Excludes one group, which finds the other active groups of a type.
-                db.AddSelectParameter("TransactionGroupID", Value2, clDatabase.SearchParameter.ParamTestEnum.ptNotEqual)
+                db.AddSelectParameter("TransactionGroupID", Value2, clDatabase.SearchParameter.ParamTestEnum.NotEqual)
                 db.AddSelectParameter("IsActive", "1")
                 db.DBSelectQuery(True, _ds, adp)
 
@@ -471,7 +471,7 @@ Public Class TransactionGroupList
                 db.AddSelectParameter("Type", Value)
                 db.AddSelectParameter("CashDrawerID", Value2)
                 db.AddSelectParameter("IsActive", "1")
-                db.AddSelectParameter("TransactionGroupID", Value3, clDatabase.SearchParameter.ParamTestEnum.ptNotEqual)
+                db.AddSelectParameter("TransactionGroupID", Value3, clDatabase.SearchParameter.ParamTestEnum.NotEqual)
                 db.DBSelectQuery(True, _ds, adp)
 
             Case DBFindEnum.ByTypeCashDrawerIDDateCreatedAndActive
@@ -534,7 +534,7 @@ Public Class TransactionGroupList
 
     End Function
 
-    Default Protected Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
+    Protected Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
         Get
             Return Item(index)
         End Get

@@ -62,8 +62,8 @@ Public Class ProductPriceList
     Public Sub DBBuild_OutOfStockInProductList(ByRef DB As clDatabase.Database, ByVal ProductIDsList As String)
         ' Both conditions are set on the Database object passed in, ready for the
         ' DBSelectQuery call that follows. ProductIDsList is used as the InArray value.
-        DB.AddSelectParameter("OutOfStock", 1, SearchParameter.ParamTestEnum.EqualTo, SearchParameter.OrderCriteriaEnum.None, False, 0)
-        DB.AddSelectParameter("ProductID", ProductIDsList, SearchParameter.ParamTestEnum.InArray, SearchParameter.OrderCriteriaEnum.None, False, 0)
+        DB.AddSelectParameter("OutOfStock", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+        DB.AddSelectParameter("ProductID", ProductIDsList, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None, False, 0)
     End Sub
 
     ''' <summary>
@@ -91,24 +91,24 @@ Public Class ProductPriceList
             _iCurrentRow = 0
             Select Case Type
                 Case DBFindEnum.ByID
-                    .DBSelectQuery(ClearRecords, _ds, adapter, "PricingID", Value, SearchParameter.ParamTestEnum.EqualTo)
+                    .DBSelectQuery(ClearRecords, _ds, adapter, "PricingID", Value, SearchParameter.ParamTestEnum.Equal)
                 Case DBFindEnum.All
                     ' PricingID not equal to 0 is the condition used to load all records.
-                    .DBSelectQuery(ClearRecords, _ds, adapter, "PricingID", "0", SearchParameter.ParamTestEnum.NotEqualTo)
+                    .DBSelectQuery(ClearRecords, _ds, adapter, "PricingID", "0", SearchParameter.ParamTestEnum.NotEqual)
                 Case DBFindEnum.AllWithExemptAmount
                     ' Both conditions are set on the shared Database object before the
                     ' DBSelectQuery call that takes no column of its own.
-                    .AddSelectParameter("PricingID", 0, SearchParameter.ParamTestEnum.NotEqualTo, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .AddSelectParameter("PricingID", 0, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, 0)
                     .AddSelectParameter("ExemptAmount", 0, SearchParameter.ParamTestEnum.GreaterThan, SearchParameter.OrderCriteriaEnum.None, False, 0)
                     .DBSelectQuery(ClearRecords, _ds, adapter)
                 Case DBFindEnum.ByPriceListID
-                    .DBSelectQuery(ClearRecords, _ds, adapter, "PriceListID", Value, SearchParameter.ParamTestEnum.EqualTo)
+                    .DBSelectQuery(ClearRecords, _ds, adapter, "PriceListID", Value, SearchParameter.ParamTestEnum.Equal)
                 Case DBFindEnum.ByPriceListIDList
-                    .DBSelectQuery(ClearRecords, _ds, adapter, "PriceListID", Value, SearchParameter.ParamTestEnum.InArray)
+                    .DBSelectQuery(ClearRecords, _ds, adapter, "PriceListID", Value, SearchParameter.ParamTestEnum.InList)
                 Case DBFindEnum.ByProductID
-                    .DBSelectQuery(ClearRecords, _ds, adapter, "ProductID", Value, SearchParameter.ParamTestEnum.EqualTo)
+                    .DBSelectQuery(ClearRecords, _ds, adapter, "ProductID", Value, SearchParameter.ParamTestEnum.Equal)
                 Case DBFindEnum.AllOutOfStock
-                    .DBSelectQuery(ClearRecords, _ds, adapter, "OutOfStock", 1, SearchParameter.ParamTestEnum.EqualTo)
+                    .DBSelectQuery(ClearRecords, _ds, adapter, "OutOfStock", 1, SearchParameter.ParamTestEnum.Equal)
                 Case DBFindEnum.ByProductIDOutOfStock
                     DBBuild_OutOfStockInProductList(Globals.GlobalSettings.Database, Value)
                     .DBSelectQuery(ClearRecords, _ds, adapter)
@@ -128,25 +128,25 @@ Public Class ProductPriceList
             _iCurrentRow = 0
             Select Case Type
                 Case DBFindEnum.ByID
-                    .DBSelectQuery(ClearRecords, _ds, adapter, "PricingID", Value, SearchParameter.ParamTestEnum.EqualTo)
+                    .DBSelectQuery(ClearRecords, _ds, adapter, "PricingID", Value, SearchParameter.ParamTestEnum.Equal)
                 Case DBFindEnum.All
-                    .DBSelectQuery(ClearRecords, _ds, adapter, "PricingID", "0", SearchParameter.ParamTestEnum.NotEqualTo)
+                    .DBSelectQuery(ClearRecords, _ds, adapter, "PricingID", "0", SearchParameter.ParamTestEnum.NotEqual)
                 Case DBFindEnum.ByPriceListID
-                    .DBSelectQuery(ClearRecords, _ds, adapter, "PriceListID", Value, SearchParameter.ParamTestEnum.EqualTo)
+                    .DBSelectQuery(ClearRecords, _ds, adapter, "PriceListID", Value, SearchParameter.ParamTestEnum.Equal)
                 Case DBFindEnum.ByPriceListIDList
-                    .DBSelectQuery(ClearRecords, _ds, adapter, "PriceListID", Value, SearchParameter.ParamTestEnum.InArray)
+                    .DBSelectQuery(ClearRecords, _ds, adapter, "PriceListID", Value, SearchParameter.ParamTestEnum.InList)
                 Case DBFindEnum.ByProductID
-                    .DBSelectQuery(ClearRecords, _ds, adapter, "ProductID", Value, SearchParameter.ParamTestEnum.EqualTo)
+                    .DBSelectQuery(ClearRecords, _ds, adapter, "ProductID", Value, SearchParameter.ParamTestEnum.Equal)
                 Case DBFindEnum.AllOutOfStock
-                    .DBSelectQuery(ClearRecords, _ds, adapter, "OutOfStock", 1, SearchParameter.ParamTestEnum.EqualTo)
+                    .DBSelectQuery(ClearRecords, _ds, adapter, "OutOfStock", 1, SearchParameter.ParamTestEnum.Equal)
                 Case DBFindEnum.ByProductIDOutOfStock
                     DBBuild_OutOfStockInProductList(Globals.GlobalSettings.Database, Value)
                     .DBSelectQuery(ClearRecords, _ds, adapter)
                 Case DBFindEnum.ByPriceListIDListAndProductIDList
                     ' Value is the InArray value for price lists, and Value2 is the InArray
                     ' value for products.
-                    .AddSelectParameter("PriceListID", Value, SearchParameter.ParamTestEnum.InArray, SearchParameter.OrderCriteriaEnum.None, False, 0)
-                    .AddSelectParameter("ProductID", Value2, SearchParameter.ParamTestEnum.InArray, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .AddSelectParameter("PriceListID", Value, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .AddSelectParameter("ProductID", Value2, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None, False, 0)
                     .DBSelectQuery(ClearRecords, _ds, adapter)
             End Select
         End With
@@ -238,7 +238,7 @@ Public Class ProductPriceList
     ''' <summary>
     ''' Retrieves the child item at the specified index.
     ''' </summary>
-    Default Protected Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
+    Protected Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
         Get
             Return Item(index)
         End Get
@@ -576,13 +576,13 @@ Public Class ProductUPCList
             _iCurrentRow = 0
             Select Case Type
                 Case DBFindEnum.ByUPC
-                    .DBSelectQuery(True, _ds, adapter, "UPC", Value, SearchParameter.ParamTestEnum.EqualTo)
+                    .DBSelectQuery(True, _ds, adapter, "UPC", Value, SearchParameter.ParamTestEnum.Equal)
                 Case DBFindEnum.All
                     ' UPC greater than an empty string loads every record with a non-empty
                     ' UPC.
                     .DBSelectQuery(True, _ds, adapter, "UPC", "", SearchParameter.ParamTestEnum.GreaterThan)
                 Case DBFindEnum.ByProductID
-                    .DBSelectQuery(True, _ds, adapter, "ProductID", Value, SearchParameter.ParamTestEnum.EqualTo)
+                    .DBSelectQuery(True, _ds, adapter, "ProductID", Value, SearchParameter.ParamTestEnum.Equal)
             End Select
         End With
     End Function
@@ -613,7 +613,7 @@ Public Class ProductUPCList
     ''' <summary>
     ''' Retrieves the child item at the specified index.
     ''' </summary>
-    Default Protected Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
+    Protected Overrides ReadOnly Property ChildItem(ByVal index As Integer) As Object
         Get
             Return Item(index)
         End Get

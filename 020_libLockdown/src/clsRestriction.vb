@@ -192,19 +192,19 @@ Public Class RestrictionFundList
         If ClearRecords Then Clear() : _iCurrentRow = 0
         Select Case Type
             Case DBFindEnum.ByID
-                db.DBSelectQuery(ClearRecords, _ds, da, "RestrictionFundID", Value, SearchParameter.ParamTestEnum.ptEqual)
+                db.DBSelectQuery(ClearRecords, _ds, da, "RestrictionFundID", Value, SearchParameter.ParamTestEnum.Equal)
             Case DBFindEnum.ByFundID
-                db.DBSelectQuery(ClearRecords, _ds, da, "FundID", Value, SearchParameter.ParamTestEnum.ptEqual)
+                db.DBSelectQuery(ClearRecords, _ds, da, "FundID", Value, SearchParameter.ParamTestEnum.Equal)
             Case DBFindEnum.All
                 ' Fetches every row by matching any RestrictionFundID above 0.
-                db.DBSelectQuery(ClearRecords, _ds, da, "RestrictionFundID", 0, SearchParameter.ParamTestEnum.ptGreaterThan)
+                db.DBSelectQuery(ClearRecords, _ds, da, "RestrictionFundID", 0, SearchParameter.ParamTestEnum.GreaterThan)
             Case DBFindEnum.ByRestrictionID
-                db.DBSelectQuery(ClearRecords, _ds, da, "RestrictionID", Value, SearchParameter.ParamTestEnum.ptEqual)
+                db.DBSelectQuery(ClearRecords, _ds, da, "RestrictionID", Value, SearchParameter.ParamTestEnum.Equal)
             Case DBFindEnum.ByFundNoBilling
-                db.DBSelectQuery(ClearRecords, _ds, da, "NoBilling", Value, SearchParameter.ParamTestEnum.ptEqual)
+                db.DBSelectQuery(ClearRecords, _ds, da, "NoBilling", Value, SearchParameter.ParamTestEnum.Equal)
             Case DBFindEnum.ByRestrictionIDList
                 ' Value holds a set of RestrictionIDs for the IN test, not a single ID.
-                db.DBSelectQuery(ClearRecords, _ds, da, "RestrictionID", Value, SearchParameter.ParamTestEnum.ptIn)
+                db.DBSelectQuery(ClearRecords, _ds, da, "RestrictionID", Value, SearchParameter.ParamTestEnum.InList)
         End Select
 
     End Function

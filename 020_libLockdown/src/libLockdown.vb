@@ -152,7 +152,7 @@ Public Class FenbedexGenericResidentImport
             Contact.LastName = Resident.LastName.Trim
             Contact.SurName = Resident.SurName.Trim
             Contact.EntityID = Resident.EntityID
-            Contact.Type = clDatabase.Contact.ContactType.Primary
+            Contact.Type = libLockdown.Contact.ContactType.Primary
             If Contact.IsNew Then
                 Contact.DBNew()
             Else
@@ -423,15 +423,15 @@ Public Class ICONResidentIO
         ' unchanged.
         If IsNumeric(LineData.EthnicGroup) Then
             Select Case CInt(LineData.EthnicGroup)
-                Case clDatabase.FinancialEntity.EthnicGroupEnum.White
+                Case libLockdown.FinancialEntity.EthnicGroupEnum.White
                     Resident.EthnicCode = FinancialEntity.EthnicGroupEnum.White
-                Case clDatabase.FinancialEntity.EthnicGroupEnum.Black
+                Case libLockdown.FinancialEntity.EthnicGroupEnum.Black
                     Resident.EthnicCode = FinancialEntity.EthnicGroupEnum.Black
-                Case clDatabase.FinancialEntity.EthnicGroupEnum.Hispanic
+                Case libLockdown.FinancialEntity.EthnicGroupEnum.Hispanic
                     Resident.EthnicCode = FinancialEntity.EthnicGroupEnum.Hispanic
-                Case clDatabase.FinancialEntity.EthnicGroupEnum.Oriental
+                Case libLockdown.FinancialEntity.EthnicGroupEnum.Oriental
                     Resident.EthnicCode = FinancialEntity.EthnicGroupEnum.Oriental
-                Case clDatabase.FinancialEntity.EthnicGroupEnum.Native_American
+                Case libLockdown.FinancialEntity.EthnicGroupEnum.Native_American
                     Resident.EthnicCode = FinancialEntity.EthnicGroupEnum.Native_American
             End Select
         End If
@@ -458,7 +458,7 @@ Public Class ICONResidentIO
         ' without any comparison.
         If LineData.ReleaseFlag <> "R" Then
             'Are we adding or changing the primary contact?
-            ResidentContacts.DBFind(ContactList.DBFindEnum.ByEntityIDAndType, Resident.EntityID, clDatabase.Contact.ContactType.Primary)
+            ResidentContacts.DBFind(ContactList.DBFindEnum.ByEntityIDAndType, Resident.EntityID, libLockdown.Contact.ContactType.Primary)
             If ResidentContacts.Count < 1 Then
                 Contact = ResidentContacts.NewContact
             Else
@@ -477,7 +477,7 @@ Public Class ICONResidentIO
             Contact.SurName = Resident.SurName.Trim
             Contact.EntityID = Resident.EntityID
             Contact.HomePhone = LineData.Phone.Trim
-            Contact.Type = clDatabase.Contact.ContactType.Primary
+            Contact.Type = libLockdown.Contact.ContactType.Primary
             If Contact.IsNew Then
                 Contact.DBNew()
             Else

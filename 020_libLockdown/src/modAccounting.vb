@@ -1,4 +1,4 @@
-Module modAccounting
+Public Module modAccounting
 
     ''' <summary>
     ''' Members are numbered from 1, so the default value 0 of an AccountType variable matches no

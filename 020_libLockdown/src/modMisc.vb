@@ -17,7 +17,7 @@ Public Module modMisc
 
     Private _OverrideDate As Date
     Private _bUseOverrideDate As Boolean = False
-    Private Structure CryptoComponents
+    Friend Structure CryptoComponents
         Public Const VerificationString As String = "VERIFICATION_STRING_PLACEHOLDER"
         Public Shared ReadOnly TokenIV As Byte() = New Byte(15) {}
     End Structure
@@ -374,7 +374,7 @@ Public Module modMisc
     ''' A wrapper around EventLog entries to select either the event logs or the custom logs for Lockdown
     ''' </summary>
     ''' <param name="Type">Possible values are "Error", "Warning", "Information", "FailureAudit", and "SuccessAudit"</param>
-    Public Sub EventLogEntry(ByVal Logger As Type, ByVal Message As String, ByVal Type As EventLogType)
+    Public Sub EventLogEntry(ByVal Logger As Type, ByVal Message As String, Optional ByVal Type As EventLogType = EventLogType.Information)
         EventLogEntry(Logger.ToString, Message, Type, Nothing)
     End Sub
 

@@ -55,8 +55,8 @@ Partial Public Class UnitTest
 
     Public validationErrors As String = ""
 
-    Public Event MaximumChanged(ByVal Maximum As Long)
-    Public Event ProgressUpdate(ByVal Value As Long)
+    Public Event MaximumChanged As MaximumChangedEventHandler
+    Public Event ProgressUpdate As ProgressUpdateEventHandler
     Private _GCNumberRequested As String
     Private _PermissionRequestedResult As MsgBoxResult = MsgBoxResult.Cancel
 

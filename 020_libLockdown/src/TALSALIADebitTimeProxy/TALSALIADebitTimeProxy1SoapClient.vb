@@ -72,7 +72,7 @@ Namespace TALSALIADebitTimeProxy
         ''' productId, because RefundInmate takes them with residentId and nothing else about the
         ''' purchase.
         ''' </summary>
-        Public Function PurchasePINDebit(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal productId As libLockdown.TALSALIAProducts, ByVal customerTransactionId As System.Guid, ByVal purchaseDate As Date, ByVal residentId As String, ByVal amount As Integer, ByVal paymentType As Integer) As libLockdown.TALSALIAPurchasePINDebitResponse
+        Public Function PurchasePINDebit(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal productId As libLockdown.TALSALIADebitTimeProxy.TALSALIAProducts, ByVal customerTransactionId As System.Guid, ByVal purchaseDate As Date, ByVal residentId As String, ByVal amount As Integer, ByVal paymentType As Integer) As libLockdown.TALSALIADebitTimeProxy.TALSALIAPurchasePINDebitResponse
             Dim inValue As libLockdown.TALSALIADebitTimeProxy.PurchasePINDebitRequest = New libLockdown.TALSALIADebitTimeProxy.PurchasePINDebitRequest()
             inValue.Body = New libLockdown.TALSALIADebitTimeProxy.PurchasePINDebitRequestBody()
             inValue.Body.encryptedAnswer = encryptedAnswer
@@ -105,7 +105,7 @@ Namespace TALSALIADebitTimeProxy
         ''' object. Callers read Body.PurchasePINDebitResult from the completed task. The request
         ''' body is filled in before the channel call starts, and nothing here waits for the task.
         ''' </summary>
-        Public Function PurchasePINDebitAsync(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal productId As libLockdown.TALSALIAProducts, ByVal customerTransactionId As System.Guid, ByVal purchaseDate As Date, ByVal residentId As String, ByVal amount As Integer, ByVal paymentType As Integer) As System.Threading.Tasks.Task(Of libLockdown.TALSALIADebitTimeProxy.PurchasePINDebitResponse)
+        Public Function PurchasePINDebitAsync(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal productId As libLockdown.TALSALIADebitTimeProxy.TALSALIAProducts, ByVal customerTransactionId As System.Guid, ByVal purchaseDate As Date, ByVal residentId As String, ByVal amount As Integer, ByVal paymentType As Integer) As System.Threading.Tasks.Task(Of libLockdown.TALSALIADebitTimeProxy.PurchasePINDebitResponse)
             Dim inValue As libLockdown.TALSALIADebitTimeProxy.PurchasePINDebitRequest = New libLockdown.TALSALIADebitTimeProxy.PurchasePINDebitRequest()
             inValue.Body = New libLockdown.TALSALIADebitTimeProxy.PurchasePINDebitRequestBody()
             inValue.Body.encryptedAnswer = encryptedAnswer
@@ -131,7 +131,7 @@ Namespace TALSALIADebitTimeProxy
         ''' The inmates array reference is stored as it is, so an empty array or Nothing reaches the
         ''' service unchanged. Nothing here checks its length or contents.
         ''' </summary>
-        Public Function BookInmates(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIAResident) As libLockdown.TALSALIABookInmatesResponse
+        Public Function BookInmates(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIADebitTimeProxy.TALSALIAResident) As libLockdown.TALSALIADebitTimeProxy.TALSALIABookInmatesResponse
             Dim inValue As libLockdown.TALSALIADebitTimeProxy.BookInmatesRequest = New libLockdown.TALSALIADebitTimeProxy.BookInmatesRequest()
             inValue.Body = New libLockdown.TALSALIADebitTimeProxy.BookInmatesRequestBody()
             inValue.Body.encryptedAnswer = encryptedAnswer
@@ -153,7 +153,7 @@ Namespace TALSALIADebitTimeProxy
         ''' Returns the full BookInmatesResponse. Read Body.BookInmatesResult once the task has
         ''' completed.
         ''' </summary>
-        Public Function BookInmatesAsync(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIAResident) As System.Threading.Tasks.Task(Of libLockdown.TALSALIADebitTimeProxy.BookInmatesResponse)
+        Public Function BookInmatesAsync(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIADebitTimeProxy.TALSALIAResident) As System.Threading.Tasks.Task(Of libLockdown.TALSALIADebitTimeProxy.BookInmatesResponse)
             Dim inValue As libLockdown.TALSALIADebitTimeProxy.BookInmatesRequest = New libLockdown.TALSALIADebitTimeProxy.BookInmatesRequest()
             inValue.Body = New libLockdown.TALSALIADebitTimeProxy.BookInmatesRequestBody()
             inValue.Body.encryptedAnswer = encryptedAnswer
@@ -174,7 +174,7 @@ Namespace TALSALIADebitTimeProxy
         ''' Same as BookInmates plus requestOptions. It returns the same TALSALIABookInmatesResponse
         ''' type, so callers can handle both results with one path.
         ''' </summary>
-        Public Function BookInmatesWithOptions(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIAResident, ByVal requestOptions As libLockdown.RequestOptions) As libLockdown.TALSALIABookInmatesResponse
+        Public Function BookInmatesWithOptions(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIADebitTimeProxy.TALSALIAResident, ByVal requestOptions As libLockdown.TALSALIADebitTimeProxy.RequestOptions) As libLockdown.TALSALIADebitTimeProxy.TALSALIABookInmatesResponse
             Dim inValue As libLockdown.TALSALIADebitTimeProxy.BookInmatesWithOptionsRequest = New libLockdown.TALSALIADebitTimeProxy.BookInmatesWithOptionsRequest()
             inValue.Body = New libLockdown.TALSALIADebitTimeProxy.BookInmatesWithOptionsRequestBody()
             inValue.Body.encryptedAnswer = encryptedAnswer
@@ -197,7 +197,7 @@ Namespace TALSALIADebitTimeProxy
         ''' Returns the full message, not TALSALIABookInmatesResponse. Read
         ''' Body.BookInmatesWithOptionsResult after completion.
         ''' </summary>
-        Public Function BookInmatesWithOptionsAsync(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIAResident, ByVal requestOptions As libLockdown.RequestOptions) As System.Threading.Tasks.Task(Of libLockdown.TALSALIADebitTimeProxy.BookInmatesWithOptionsResponse)
+        Public Function BookInmatesWithOptionsAsync(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIADebitTimeProxy.TALSALIAResident, ByVal requestOptions As libLockdown.TALSALIADebitTimeProxy.RequestOptions) As System.Threading.Tasks.Task(Of libLockdown.TALSALIADebitTimeProxy.BookInmatesWithOptionsResponse)
             Dim inValue As libLockdown.TALSALIADebitTimeProxy.BookInmatesWithOptionsRequest = New libLockdown.TALSALIADebitTimeProxy.BookInmatesWithOptionsRequest()
             inValue.Body = New libLockdown.TALSALIADebitTimeProxy.BookInmatesWithOptionsRequestBody()
             inValue.Body.encryptedAnswer = encryptedAnswer
@@ -219,7 +219,7 @@ Namespace TALSALIADebitTimeProxy
         ''' Release takes full TALSALIAResident objects in the same array shape as booking, not bare
         ''' identifiers.
         ''' </summary>
-        Public Function ReleaseInmates(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIAResident) As libLockdown.TALSALIAReleaseInmatesResponse
+        Public Function ReleaseInmates(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIADebitTimeProxy.TALSALIAResident) As libLockdown.TALSALIADebitTimeProxy.TALSALIAReleaseInmatesResponse
             Dim inValue As libLockdown.TALSALIADebitTimeProxy.ReleaseInmatesRequest = New libLockdown.TALSALIADebitTimeProxy.ReleaseInmatesRequest()
             inValue.Body = New libLockdown.TALSALIADebitTimeProxy.ReleaseInmatesRequestBody()
             inValue.Body.encryptedAnswer = encryptedAnswer
@@ -240,7 +240,7 @@ Namespace TALSALIADebitTimeProxy
         ''' <summary>
         ''' Returns the full ReleaseInmatesResponse. The result is in Body.ReleaseInmatesResult.
         ''' </summary>
-        Public Function ReleaseInmatesAsync(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIAResident) As System.Threading.Tasks.Task(Of libLockdown.TALSALIADebitTimeProxy.ReleaseInmatesResponse)
+        Public Function ReleaseInmatesAsync(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIADebitTimeProxy.TALSALIAResident) As System.Threading.Tasks.Task(Of libLockdown.TALSALIADebitTimeProxy.ReleaseInmatesResponse)
             Dim inValue As libLockdown.TALSALIADebitTimeProxy.ReleaseInmatesRequest = New libLockdown.TALSALIADebitTimeProxy.ReleaseInmatesRequest()
             inValue.Body = New libLockdown.TALSALIADebitTimeProxy.ReleaseInmatesRequestBody()
             inValue.Body.encryptedAnswer = encryptedAnswer
@@ -261,7 +261,7 @@ Namespace TALSALIADebitTimeProxy
         ''' Same as UpdateInmates plus requestOptions, and it returns the same
         ''' TALSALIAUpdateInmatesResponse type.
         ''' </summary>
-        Public Function UpdateInmatesWithOptions(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIAResident, ByVal requestOptions As libLockdown.RequestOptions) As libLockdown.TALSALIAUpdateInmatesResponse
+        Public Function UpdateInmatesWithOptions(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIADebitTimeProxy.TALSALIAResident, ByVal requestOptions As libLockdown.TALSALIADebitTimeProxy.RequestOptions) As libLockdown.TALSALIADebitTimeProxy.TALSALIAUpdateInmatesResponse
             Dim inValue As libLockdown.TALSALIADebitTimeProxy.UpdateInmatesWithOptionsRequest = New libLockdown.TALSALIADebitTimeProxy.UpdateInmatesWithOptionsRequest()
             inValue.Body = New libLockdown.TALSALIADebitTimeProxy.UpdateInmatesWithOptionsRequestBody()
             inValue.Body.encryptedAnswer = encryptedAnswer
@@ -283,7 +283,7 @@ Namespace TALSALIADebitTimeProxy
         ''' <summary>
         ''' Returns the full message. The result is in Body.UpdateInmatesWithOptionsResult.
         ''' </summary>
-        Public Function UpdateInmatesWithOptionsAsync(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIAResident, ByVal requestOptions As libLockdown.RequestOptions) As System.Threading.Tasks.Task(Of libLockdown.TALSALIADebitTimeProxy.UpdateInmatesWithOptionsResponse)
+        Public Function UpdateInmatesWithOptionsAsync(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIADebitTimeProxy.TALSALIAResident, ByVal requestOptions As libLockdown.TALSALIADebitTimeProxy.RequestOptions) As System.Threading.Tasks.Task(Of libLockdown.TALSALIADebitTimeProxy.UpdateInmatesWithOptionsResponse)
             Dim inValue As libLockdown.TALSALIADebitTimeProxy.UpdateInmatesWithOptionsRequest = New libLockdown.TALSALIADebitTimeProxy.UpdateInmatesWithOptionsRequest()
             inValue.Body = New libLockdown.TALSALIADebitTimeProxy.UpdateInmatesWithOptionsRequestBody()
             inValue.Body.encryptedAnswer = encryptedAnswer
@@ -305,7 +305,7 @@ Namespace TALSALIADebitTimeProxy
         ''' Same as RosterSync plus requestOptions, and it returns the same
         ''' TALSALIARosterSyncResponse type.
         ''' </summary>
-        Public Function RosterSyncWithOptions(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIAResident, ByVal requestOptions As libLockdown.RequestOptions) As libLockdown.TALSALIARosterSyncResponse
+        Public Function RosterSyncWithOptions(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIADebitTimeProxy.TALSALIAResident, ByVal requestOptions As libLockdown.TALSALIADebitTimeProxy.RequestOptions) As libLockdown.TALSALIADebitTimeProxy.TALSALIARosterSyncResponse
             Dim inValue As libLockdown.TALSALIADebitTimeProxy.RosterSyncWithOptionsRequest = New libLockdown.TALSALIADebitTimeProxy.RosterSyncWithOptionsRequest()
             inValue.Body = New libLockdown.TALSALIADebitTimeProxy.RosterSyncWithOptionsRequestBody()
             inValue.Body.encryptedAnswer = encryptedAnswer
@@ -327,7 +327,7 @@ Namespace TALSALIADebitTimeProxy
         ''' <summary>
         ''' Returns the full message. The result is in Body.RosterSyncWithOptionsResult.
         ''' </summary>
-        Public Function RosterSyncWithOptionsAsync(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIAResident, ByVal requestOptions As libLockdown.RequestOptions) As System.Threading.Tasks.Task(Of libLockdown.TALSALIADebitTimeProxy.RosterSyncWithOptionsResponse)
+        Public Function RosterSyncWithOptionsAsync(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIADebitTimeProxy.TALSALIAResident, ByVal requestOptions As libLockdown.TALSALIADebitTimeProxy.RequestOptions) As System.Threading.Tasks.Task(Of libLockdown.TALSALIADebitTimeProxy.RosterSyncWithOptionsResponse)
             Dim inValue As libLockdown.TALSALIADebitTimeProxy.RosterSyncWithOptionsRequest = New libLockdown.TALSALIADebitTimeProxy.RosterSyncWithOptionsRequest()
             inValue.Body = New libLockdown.TALSALIADebitTimeProxy.RosterSyncWithOptionsRequestBody()
             inValue.Body.encryptedAnswer = encryptedAnswer
@@ -349,7 +349,7 @@ Namespace TALSALIADebitTimeProxy
         ''' Sends the whole array in one request. An empty array or Nothing is passed through
         ''' unchanged.
         ''' </summary>
-        Public Function UpdateInmates(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIAResident) As libLockdown.TALSALIAUpdateInmatesResponse
+        Public Function UpdateInmates(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIADebitTimeProxy.TALSALIAResident) As libLockdown.TALSALIADebitTimeProxy.TALSALIAUpdateInmatesResponse
             Dim inValue As libLockdown.TALSALIADebitTimeProxy.UpdateInmatesRequest = New libLockdown.TALSALIADebitTimeProxy.UpdateInmatesRequest()
             inValue.Body = New libLockdown.TALSALIADebitTimeProxy.UpdateInmatesRequestBody()
             inValue.Body.encryptedAnswer = encryptedAnswer
@@ -370,7 +370,7 @@ Namespace TALSALIADebitTimeProxy
         ''' <summary>
         ''' Returns the full UpdateInmatesResponse. The result is in Body.UpdateInmatesResult.
         ''' </summary>
-        Public Function UpdateInmatesAsync(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIAResident) As System.Threading.Tasks.Task(Of libLockdown.TALSALIADebitTimeProxy.UpdateInmatesResponse)
+        Public Function UpdateInmatesAsync(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIADebitTimeProxy.TALSALIAResident) As System.Threading.Tasks.Task(Of libLockdown.TALSALIADebitTimeProxy.UpdateInmatesResponse)
             Dim inValue As libLockdown.TALSALIADebitTimeProxy.UpdateInmatesRequest = New libLockdown.TALSALIADebitTimeProxy.UpdateInmatesRequest()
             inValue.Body = New libLockdown.TALSALIADebitTimeProxy.UpdateInmatesRequestBody()
             inValue.Body.encryptedAnswer = encryptedAnswer
@@ -391,7 +391,7 @@ Namespace TALSALIADebitTimeProxy
         ''' The roster is sent as one array in a single request, and the result comes back as one
         ''' TALSALIARosterSyncResponse.
         ''' </summary>
-        Public Function RosterSync(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIAResident) As libLockdown.TALSALIARosterSyncResponse
+        Public Function RosterSync(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIADebitTimeProxy.TALSALIAResident) As libLockdown.TALSALIADebitTimeProxy.TALSALIARosterSyncResponse
             Dim inValue As libLockdown.TALSALIADebitTimeProxy.RosterSyncRequest = New libLockdown.TALSALIADebitTimeProxy.RosterSyncRequest()
             inValue.Body = New libLockdown.TALSALIADebitTimeProxy.RosterSyncRequestBody()
             inValue.Body.encryptedAnswer = encryptedAnswer
@@ -412,7 +412,7 @@ Namespace TALSALIADebitTimeProxy
         ''' <summary>
         ''' Returns the full RosterSyncResponse. The result is in Body.RosterSyncResult.
         ''' </summary>
-        Public Function RosterSyncAsync(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIAResident) As System.Threading.Tasks.Task(Of libLockdown.TALSALIADebitTimeProxy.RosterSyncResponse)
+        Public Function RosterSyncAsync(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIADebitTimeProxy.TALSALIAResident) As System.Threading.Tasks.Task(Of libLockdown.TALSALIADebitTimeProxy.RosterSyncResponse)
             Dim inValue As libLockdown.TALSALIADebitTimeProxy.RosterSyncRequest = New libLockdown.TALSALIADebitTimeProxy.RosterSyncRequest()
             inValue.Body = New libLockdown.TALSALIADebitTimeProxy.RosterSyncRequestBody()
             inValue.Body.encryptedAnswer = encryptedAnswer
@@ -433,7 +433,7 @@ Namespace TALSALIADebitTimeProxy
         ''' Residents are passed as the same TALSALIAResident array used by the roster calls. One
         ''' TALSALIAInmateBalanceResponse comes back for the whole array, not one per resident.
         ''' </summary>
-        Public Function InmateBalances(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIAResident) As libLockdown.TALSALIAInmateBalanceResponse
+        Public Function InmateBalances(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIADebitTimeProxy.TALSALIAResident) As libLockdown.TALSALIADebitTimeProxy.TALSALIAInmateBalanceResponse
             Dim inValue As libLockdown.TALSALIADebitTimeProxy.InmateBalancesRequest = New libLockdown.TALSALIADebitTimeProxy.InmateBalancesRequest()
             inValue.Body = New libLockdown.TALSALIADebitTimeProxy.InmateBalancesRequestBody()
             inValue.Body.encryptedAnswer = encryptedAnswer
@@ -454,7 +454,7 @@ Namespace TALSALIADebitTimeProxy
         ''' <summary>
         ''' Returns the full message. The balances are in Body.InmateBalancesResult.
         ''' </summary>
-        Public Function InmateBalancesAsync(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIAResident) As System.Threading.Tasks.Task(Of libLockdown.TALSALIADebitTimeProxy.InmateBalancesResponse)
+        Public Function InmateBalancesAsync(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIADebitTimeProxy.TALSALIAResident) As System.Threading.Tasks.Task(Of libLockdown.TALSALIADebitTimeProxy.InmateBalancesResponse)
             Dim inValue As libLockdown.TALSALIADebitTimeProxy.InmateBalancesRequest = New libLockdown.TALSALIADebitTimeProxy.InmateBalancesRequest()
             inValue.Body = New libLockdown.TALSALIADebitTimeProxy.InmateBalancesRequestBody()
             inValue.Body.encryptedAnswer = encryptedAnswer
@@ -476,7 +476,7 @@ Namespace TALSALIADebitTimeProxy
         ''' amount or purchase date is sent, so these must match the values given to
         ''' PurchasePINDebit.
         ''' </summary>
-        Public Function RefundInmate(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal productId As libLockdown.TALSALIAProducts, ByVal customerTransactionId As System.Guid, ByVal residentId As String) As libLockdown.TALSALIARefundResponse
+        Public Function RefundInmate(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal productId As libLockdown.TALSALIADebitTimeProxy.TALSALIAProducts, ByVal customerTransactionId As System.Guid, ByVal residentId As String) As libLockdown.TALSALIADebitTimeProxy.TALSALIARefundResponse
             Dim inValue As libLockdown.TALSALIADebitTimeProxy.RefundInmateRequest = New libLockdown.TALSALIADebitTimeProxy.RefundInmateRequest()
             inValue.Body = New libLockdown.TALSALIADebitTimeProxy.RefundInmateRequestBody()
             inValue.Body.encryptedAnswer = encryptedAnswer
@@ -500,7 +500,7 @@ Namespace TALSALIADebitTimeProxy
         ''' Returns the full RefundInmateResponse. The result is in Body.RefundInmateResult after
         ''' completion.
         ''' </summary>
-        Public Function RefundInmateAsync(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal productId As libLockdown.TALSALIAProducts, ByVal customerTransactionId As System.Guid, ByVal residentId As String) As System.Threading.Tasks.Task(Of libLockdown.TALSALIADebitTimeProxy.RefundInmateResponse)
+        Public Function RefundInmateAsync(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal productId As libLockdown.TALSALIADebitTimeProxy.TALSALIAProducts, ByVal customerTransactionId As System.Guid, ByVal residentId As String) As System.Threading.Tasks.Task(Of libLockdown.TALSALIADebitTimeProxy.RefundInmateResponse)
             Dim inValue As libLockdown.TALSALIADebitTimeProxy.RefundInmateRequest = New libLockdown.TALSALIADebitTimeProxy.RefundInmateRequest()
             inValue.Body = New libLockdown.TALSALIADebitTimeProxy.RefundInmateRequestBody()
             inValue.Body.encryptedAnswer = encryptedAnswer
@@ -523,7 +523,7 @@ Namespace TALSALIADebitTimeProxy
         ''' Enabling uses the same array shape as booking and release. The array is sent as given,
         ''' without checks here.
         ''' </summary>
-        Public Function EnableInmates(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIAResident) As libLockdown.TALSALIAEnableInmatesResponse
+        Public Function EnableInmates(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIADebitTimeProxy.TALSALIAResident) As libLockdown.TALSALIADebitTimeProxy.TALSALIAEnableInmatesResponse
             Dim inValue As libLockdown.TALSALIADebitTimeProxy.EnableInmatesRequest = New libLockdown.TALSALIADebitTimeProxy.EnableInmatesRequest()
             inValue.Body = New libLockdown.TALSALIADebitTimeProxy.EnableInmatesRequestBody()
             inValue.Body.encryptedAnswer = encryptedAnswer
@@ -544,7 +544,7 @@ Namespace TALSALIADebitTimeProxy
         ''' <summary>
         ''' Returns the full message. The result is in Body.EnableInmatesResult.
         ''' </summary>
-        Public Function EnableInmatesAsync(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIAResident) As System.Threading.Tasks.Task(Of libLockdown.TALSALIADebitTimeProxy.EnableInmatesResponse)
+        Public Function EnableInmatesAsync(ByVal encryptedAnswer As String, ByVal emailCode As Integer, ByVal TALSALIAAuthToken As String, ByVal Endpoint As String, ByVal siteId As String, ByVal inmates() As libLockdown.TALSALIADebitTimeProxy.TALSALIAResident) As System.Threading.Tasks.Task(Of libLockdown.TALSALIADebitTimeProxy.EnableInmatesResponse)
             Dim inValue As libLockdown.TALSALIADebitTimeProxy.EnableInmatesRequest = New libLockdown.TALSALIADebitTimeProxy.EnableInmatesRequest()
             inValue.Body = New libLockdown.TALSALIADebitTimeProxy.EnableInmatesRequestBody()
             inValue.Body.encryptedAnswer = encryptedAnswer

@@ -10,10 +10,6 @@ Imports System.Xml.Serialization
 
 Namespace VisitationLogService
     
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0"),  _
-     System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Web.Services.WebServiceBindingAttribute(Name:="VisitationLogServiceSoap", [Namespace]:="http://deposits.example/Services/VisitationLogService")>  _
     Partial Public Class VisitationLogService
         Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
         

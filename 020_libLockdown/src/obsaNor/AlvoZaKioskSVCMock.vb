@@ -1,5 +1,5 @@
 Imports libLockdown
-Namespace Global.obsaNor
+Namespace Global.libLockdown
 ''' <summary>
 ''' No members are declared for this mock in this file.
 ''' </summary>

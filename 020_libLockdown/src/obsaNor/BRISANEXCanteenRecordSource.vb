@@ -1,16 +1,16 @@
 Imports libLockdown
 Imports System.Data.SqlClient
 Imports clDatabase
-Imports obsaNor.GenericImport
-Imports obsaNor.BRISANEXCanteenProxy
+Imports libLockdown.GenericImport
+Imports libLockdown.BRISANEXCanteenProxy
 
-Namespace Global.obsaNor
+Namespace Global.libLockdown
     ''' <summary>
     ''' Reads weekly spending data from the BRISANEX canteen service and maps each inmate to a
     ''' seventeen-field record.
     ''' </summary>
     Public Class BRISANEXCanteenRecordSource
-        Inherits obsaNor.GenericImport.WSRecordSource
+        Inherits libLockdown.GenericImport.WSRecordSource
 
 
         ''' <summary>
@@ -41,7 +41,7 @@ Namespace Global.obsaNor
 
                 If response.Inmates IsNot Nothing Then
 
-                    For Each currentInmate As obsaNor.BRISANEXCanteenProxy.Inmate In response.Inmates
+                    For Each currentInmate As libLockdown.BRISANEXCanteenProxy.Inmate In response.Inmates
                         ' A Nothing field, including InmateName, makes ToString throw. That inmate
                         ' is logged by DOC number and skipped.
                         Try
@@ -66,7 +66,7 @@ Namespace Global.obsaNor
                             currentResi.Add(currentInmate.releaseDate.ToString)
                             currentResi.Add(currentInmate.status.ToString)
                             currentResi.Add(currentInmate.trustFundAccountBalance.ToString)
-                            outList.Add(New obsaNor.GenericImport.UnparsedRecord(currentResi.ToArray(GetType(String))))
+                            outList.Add(New libLockdown.GenericImport.UnparsedRecord(currentResi.ToArray(GetType(String))))
                         Catch ex As Exception
                             Call modMisc.EventLogEntry(Me.GetType, "BRISANEX Canteen Resident Import: Could not import resident with ID: " & currentInmate.inmateDOCNumber & " error: " & ex.ToString, EventLogType.Error)
                         End Try

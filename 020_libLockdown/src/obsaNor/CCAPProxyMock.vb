@@ -1,5 +1,5 @@
 Imports libLockdown
-Namespace Global.obsaNor
+Namespace Global.libLockdown
 ''' <summary>
 ''' Every member has an empty body, so each returns Nothing, and ClearModifiedFlag returns False.
 ''' Callers get no account data.
@@ -7,19 +7,19 @@ Namespace Global.obsaNor
 Public Class CCAPProxyMock
     Implements ICCAPProxy
 
-    Public Function AccountChanges(ByVal request As obsaNor.CCAPProxy.AccountChangesRequest) As obsaNor.CCAPProxy.AccountChangesResponse Implements obsaNor.ICCAPProxy.AccountChanges
+    Public Function AccountChanges(ByVal request As libLockdown.CCAPProxy.AccountChangesRequest) As libLockdown.CCAPProxy.AccountChangesResponse Implements libLockdown.ICCAPProxy.AccountChanges
     End Function
 
-    Public Function ClearModifiedFlag(ByVal RefNo As String) As Boolean Implements obsaNor.ICCAPProxy.ClearModifiedFlag
+    Public Function ClearModifiedFlag(ByVal RefNo As String) As Boolean Implements libLockdown.ICCAPProxy.ClearModifiedFlag
     End Function
 
-    Public Function DetaineeByPermanentID(ByVal PermanentID As String) As obsaNor.CCAPProxy.ResidentAccountResult Implements obsaNor.ICCAPProxy.DetaineeByPermanentID
+    Public Function DetaineeByPermanentID(ByVal PermanentID As String) As libLockdown.CCAPProxy.ResidentAccountResult Implements libLockdown.ICCAPProxy.DetaineeByPermanentID
     End Function
 
-    Public Function SynchronizeAccounts() As obsaNor.CCAPProxy.ResidentResult() Implements obsaNor.ICCAPProxy.SynchronizeAccounts
+    Public Function SynchronizeAccounts() As libLockdown.CCAPProxy.ResidentResult() Implements libLockdown.ICCAPProxy.SynchronizeAccounts
     End Function
 
-    Public Function SynchronizeAccounts2() As obsaNor.CCAPProxy.ResidentResult() Implements obsaNor.ICCAPProxy.SynchronizeAccounts2
+    Public Function SynchronizeAccounts2() As libLockdown.CCAPProxy.ResidentResult() Implements libLockdown.ICCAPProxy.SynchronizeAccounts2
     End Function
 
 End Class

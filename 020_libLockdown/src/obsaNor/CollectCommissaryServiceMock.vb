@@ -1,13 +1,13 @@
 Imports libLockdown
-Imports obsaNor.CollectCommissaryWS
-Namespace Global.obsaNor
+Imports libLockdown.CollectCommissaryWS
+Namespace Global.libLockdown
 ''' <summary>
 ''' Test double for the commissary service. Responses are queued on stacks, so the last one pushed
 ''' is served first. Each call uses one response; when none is queued, the call returns
 ''' GeneralError.
 ''' </summary>
 Public Class CollectCommissaryServiceMock
-    Implements obsaNor.ICollectCommissaryService
+    Implements libLockdown.ICollectCommissaryService
 
     ''' <summary>
     ''' Paired with _BatchStatusResponse. Both are pushed and popped together so code and status

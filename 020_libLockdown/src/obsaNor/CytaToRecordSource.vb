@@ -1,12 +1,11 @@
 Imports libLockdown
-Imports obsaNor
-Namespace Global.obsaNor
+Namespace Global.libLockdown
     ''' <summary>
     ''' Reads one XML document from the CytaTo service and turns each inmate element into a
     ''' six-field record.
     ''' </summary>
     Public Class CytaToRecordSource
-        Inherits obsaNor.GenericImport.WSRecordSource
+        Inherits libLockdown.GenericImport.WSRecordSource
 
         Public Sub New(ByVal TimerIntervalMinutes As Integer, ByVal EndPoint As String, ByVal ProxyEndPoint As String, ByVal Username As String, ByVal Password As String, ByVal Domain As String, ByVal SiteCode As String)
             MyBase.New(TimerIntervalMinutes, EndPoint, ProxyEndPoint, Username, Password, Domain, SiteCode)
@@ -71,7 +70,7 @@ Namespace Global.obsaNor
                                 currentResi.Add(inmateBalance)
                                 currentResi.Add(indigentBenefit)
                                 currentResi.Add(restrictions)
-                                outList.Add(New obsaNor.GenericImport.UnparsedRecord(currentResi.ToArray(GetType(String))))
+                                outList.Add(New libLockdown.GenericImport.UnparsedRecord(currentResi.ToArray(GetType(String))))
                             End If
                         Next
                     End If

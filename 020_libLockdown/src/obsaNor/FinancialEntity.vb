@@ -1,13 +1,13 @@
 Imports libLockdown
 Imports libDebitCards.DebitCards
 Imports Newtonsoft.Json
-Imports obsaNor.GlobalUtilities
-Imports obsaNor.Validation
+Imports libLockdown.GlobalUtilities
+Imports libLockdown.Validation
 Imports System.Net.Http.Headers
 
-Imports ListRetrieveType = obsaNor.FinancialEntityList.RetrieveTypes
+Imports ListRetrieveType = libLockdown.FinancialEntityList.RetrieveTypes
 
-Namespace Global.obsaNor
+Namespace Global.libLockdown
 
 	Partial Public Class FinancialEntity
 		Inherits TableBase
@@ -19,7 +19,7 @@ Namespace Global.obsaNor
 		''' sets it. On failure AmountShort holds the gap, e.g. 5000 against 3000 gives 2000. On
 		''' success AmountShort is 0.
 		''' </summary>
-		Private Function SufficientFundsCheck(Amount As Long, IgnoreDebt As Boolean, ReissueNumber As Long, BankAccountID As Integer, ByRef AmountShort As Long, IsRelease As Boolean) As Boolean
+		Private Overloads Function SufficientFundsCheck(Amount As Long, IgnoreDebt As Boolean, ReissueNumber As Long, BankAccountID As Integer, ByRef AmountShort As Long, IsRelease As Boolean) As Boolean
 			AmountShort = 0
 			LoadAccounts()
 			If IgnoreDebt = False Then
@@ -54,8 +54,8 @@ Namespace Global.obsaNor
 
 						' Site funds here is the entity configured as the over/short entity.
 						Dim SiteFunds As FinancialEntity = GlobalSettings.SiteFunds.Find(GlobalSettings.UserOptions.OverShortEntityID)
-						SiteFunds.BillInternal(ParentTrans, Me, Amount, "LOAN TO COVER INSUFFICIENT FUNDS:" & vbCrLf & Comment, obsaNor.Transaction.BillTypeEnum.Loan, BankAccountID, , DateWritten, DatePosted, GUIDReference, , , , True, , , , , , )
-						BillInternal(ParentTrans, SiteFunds, Amount, "REPAY LOAN TO COVER INSUFFICIENT FUNDS:" & vbCrLf & Comment, obsaNor.Transaction.BillTypeEnum.LoanRepayment, BankAccountID, , DateWritten, DatePosted, GUIDReference, , , , False, , , , , , )
+						SiteFunds.BillInternal(ParentTrans, Me, Amount, "LOAN TO COVER INSUFFICIENT FUNDS:" & vbCrLf & Comment, libLockdown.Transaction.BillTypeEnum.Loan, BankAccountID, , DateWritten, DatePosted, GUIDReference, , , , True, , , , , , )
+						BillInternal(ParentTrans, SiteFunds, Amount, "REPAY LOAN TO COVER INSUFFICIENT FUNDS:" & vbCrLf & Comment, libLockdown.Transaction.BillTypeEnum.LoanRepayment, BankAccountID, , DateWritten, DatePosted, GUIDReference, , , , False, , , , , , )
 					End If
 				End If
 			End If
@@ -115,7 +115,7 @@ Namespace Global.obsaNor
 					' Only a parent of type ResidentRelease is checked as a release. A group
 					' release parent has type ReleaseGroup and is checked like an ordinary
 					' disbursement.
-					If Not MainTransaction Is Nothing AndAlso MainTransaction.Type = obsaNor.Transaction.TransactionType.ResidentRelease Then
+					If Not MainTransaction Is Nothing AndAlso MainTransaction.Type = libLockdown.Transaction.TransactionType.ResidentRelease Then
 						FundOK = SufficientFundsCheck(Amount, IgnoreDebt, ReissueNumber, CashDrawer.BankAccountID, AmountShort, True)
 					Else
 						FundOK = SufficientFundsCheck(Amount, IgnoreDebt, ReissueNumber, CashDrawer.BankAccountID, AmountShort, False)
@@ -138,7 +138,7 @@ Namespace Global.obsaNor
 				Database.JoinTransaction()
 				Trans = New Transaction
 				Trans.PrimaryEntityID = Me.EntityID
-				Trans.Type = obsaNor.Transaction.TransactionType.CashDisbursement
+				Trans.Type = libLockdown.Transaction.TransactionType.CashDisbursement
 				Trans.WriteAmount = Amount
 				Trans.ClrAmount = Amount
 				Trans.CommentOrig = Comment
@@ -254,7 +254,7 @@ Namespace Global.obsaNor
 			' transaction is joined, so the rollback below does not cover them.
 			If Not SkipPhoneTimeRefund Then
 				PayTile = System.String.Empty
-				For Each myEntity As obsaNor.FinancialEntity In Residents
+				For Each myEntity As libLockdown.FinancialEntity In Residents
 					Dim sError As System.String = System.String.Empty
 					sError = myEntity.PhoneTimeRefund
 					If sError <> System.String.Empty Then
@@ -278,7 +278,7 @@ Namespace Global.obsaNor
 				GlobalSettings.Database.JoinTransaction()
 				Dim MainTransaction As New Transaction
 
-				MainTransaction.Type = obsaNor.Transaction.TransactionType.ReleaseGroup
+				MainTransaction.Type = libLockdown.Transaction.TransactionType.ReleaseGroup
 
 				MainTransaction.DateWritten = DateWritten
 				MainTransaction.DatePosted = DatePosted
@@ -313,19 +313,19 @@ Namespace Global.obsaNor
 					Select Case Type
 
 						Case ResidentGroupReleaseType.CheckDisburse
-							Resident.ReleaseResidentOrig(obsaNor.FinancialEntity.ResidentReleaseType.CheckDisbursement, "", "", 0, 0, False,
+							Resident.ReleaseResidentOrig(libLockdown.FinancialEntity.ResidentReleaseType.CheckDisbursement, "", "", 0, 0, False,
 							ItemCount, SavingsItemCount, False, DateWritten, DatePosted, "", 0, 0, Nothing, ReleaseAmount, SavingsReleaseAmount, CollectionFund,
 							MainTransaction.TransactionID, 0, "", "", CreateTransactionDetail, Address, City, State, ZipCode, VendorID, StateID, SocialSecurityNumber, InstitutionName, "", "", ReleaseText, False, False, IgnoreDebt, False, Nothing, Nothing, ReleaseText2, False, False)
 							ResidentCount += ReleaseAmount
 							SavingsCashAmount += SavingsReleaseAmount
 						Case ResidentGroupReleaseType.CashDisburse
 
-							Resident.ReleaseResidentOrig(obsaNor.FinancialEntity.ResidentReleaseType.CashDisbursement, "", "", 0, 0, False,
+							Resident.ReleaseResidentOrig(libLockdown.FinancialEntity.ResidentReleaseType.CashDisbursement, "", "", 0, 0, False,
 							SavingsItemCount, ItemCount, False, DateWritten, DatePosted, "", 0, 0, Nothing, ReleaseAmount, SavingsReleaseAmount, CollectionFund, MainTransaction.TransactionID, 0, "", "", CreateTransactionDetail, Address, City, State, ZipCode, VendorID, StateID, SocialSecurityNumber, InstitutionName, "", "", ReleaseText, False, False, IgnoreDebt, False, Nothing, Nothing, ReleaseText2, False, False)
 							ResidentCount += ReleaseAmount
 							SavingsCashAmount += SavingsReleaseAmount
 						Case ResidentGroupReleaseType.ACHDisburse
-							Resident.ReleaseResidentOrig(obsaNor.FinancialEntity.ResidentReleaseType.ACHDisbursement, "", "", 0, 0, False,
+							Resident.ReleaseResidentOrig(libLockdown.FinancialEntity.ResidentReleaseType.ACHDisbursement, "", "", 0, 0, False,
 							ItemCount, SavingsItemCount, False, DateWritten, DatePosted, "", 0, 0, Nothing, ReleaseAmount, SavingsReleaseAmount, CollectionFund,
 							MainTransaction.TransactionID, 0, "", "", CreateTransactionDetail, Address, City, State, ZipCode, VendorID, StateID, SocialSecurityNumber, InstitutionName, "", "", ReleaseText, False, False, IgnoreDebt, False, Nothing, Nothing, ReleaseText2, False, False)
 							ResidentCount += ReleaseAmount
@@ -333,7 +333,7 @@ Namespace Global.obsaNor
 						' NoDisburse releases each resident but adds nothing to the totals, so no
 						' group payment follows.
 						Case ResidentGroupReleaseType.NoDisburse
-							Resident.ReleaseResidentOrig(obsaNor.FinancialEntity.ResidentReleaseType.NoDisbursement, "", "", 0, 0, False,
+							Resident.ReleaseResidentOrig(libLockdown.FinancialEntity.ResidentReleaseType.NoDisbursement, "", "", 0, 0, False,
 							 SavingsItemCount, ItemCount, False, DateWritten, DatePosted, "", 0, 0, Nothing, ReleaseAmount, SavingsReleaseAmount, CollectionFund,
 							MainTransaction.TransactionID, 0, "", "", CreateTransactionDetail, Address, City, State, ZipCode, VendorID, StateID, SocialSecurityNumber, InstitutionName, "", "", ReleaseText, False, False, IgnoreDebt, False, Nothing, Nothing, ReleaseText2, False, False)
 						Case Else
@@ -355,10 +355,10 @@ Namespace Global.obsaNor
 							rCheckTransactionID = CollectionFund.CashDisbursement(GlobalSettings.Database, MainTransaction, ResidentCount, "Cash Disbursement for Release " & MainTransaction.TransactionID, False, DateWritten, DatePosted, CheckGUIDReference, 0, 0, False)
 						Case ResidentGroupReleaseType.CheckDisburse
 
-							rCheckTransactionID = CollectionFund.CheckDisbursement(GlobalSettings.Database, MainTransaction, PayTo, CheckNumber, ResidentCount, Comment, PrintCheck, False, DateWritten, DatePosted, CheckGUIDReference, 0, 0, BankAccountID, False, False, Address, City, State, ZipCode, "", "", "", "", False, obsaNor.Transaction.CheckTypes.StandardCheck)
+							rCheckTransactionID = CollectionFund.CheckDisbursement(GlobalSettings.Database, MainTransaction, PayTo, CheckNumber, ResidentCount, Comment, PrintCheck, False, DateWritten, DatePosted, CheckGUIDReference, 0, 0, BankAccountID, False, False, Address, City, State, ZipCode, "", "", "", "", False, libLockdown.Transaction.CheckTypes.StandardCheck)
 						Case ResidentGroupReleaseType.ACHDisburse
 
-							rCheckTransactionID = CollectionFund.ACHDebit(GlobalSettings.Database, MainTransaction, obsaNor.Transaction.ACHTypes.Disbursement, BankAccountID, ResidentCount, Comment, DateWritten, DatePosted, CheckGUIDReference)
+							rCheckTransactionID = CollectionFund.ACHDebit(GlobalSettings.Database, MainTransaction, libLockdown.Transaction.ACHTypes.Disbursement, BankAccountID, ResidentCount, Comment, DateWritten, DatePosted, CheckGUIDReference)
 							MainTransaction.ACHGroupReleaseRefundFinancialInterface(CollectionFund.EntityID, rCheckTransactionID, False)
 
 

@@ -1,7 +1,7 @@
 Imports libLockdown
 Imports System.IO
 
-Namespace Global.obsaNor
+Namespace Global.libLockdown
 ''' <summary>
 ''' Test double for HomeWAV. Balances come from the shared unit test helper, or from files under a
 ''' fixed folder when UseLocalFileMock is set.

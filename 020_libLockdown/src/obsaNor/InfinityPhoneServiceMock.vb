@@ -1,7 +1,7 @@
 Imports libLockdown
-Imports obsaNor.InfinityDebitTime
+Imports libLockdown.InfinityDebitTime
 
-Namespace Global.obsaNor
+Namespace Global.libLockdown
 ''' <summary>
 ''' Test double for the Infinity service. Only GetAccount reads a balance; the other calls report
 ''' success with TransactionId 1 whatever their input.

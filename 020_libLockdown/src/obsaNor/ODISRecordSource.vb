@@ -1,11 +1,10 @@
 Imports libLockdown
-Imports obsaNor
-Namespace Global.obsaNor
+Namespace Global.libLockdown
     ''' <summary>
     ''' The record's fields and their order come from the comma-separated fromFields setting.
     ''' </summary>
     Public Class ODISRecordSource
-        Inherits obsaNor.GenericImport.WSRecordSource
+        Inherits libLockdown.GenericImport.WSRecordSource
         Public Sub New(ByVal TimerIntervalMinutes As Integer, ByVal EndPoint As String, ByVal ProxyEndPoint As String, ByVal Username As String, ByVal Password As String, ByVal Domain As String, ByVal SiteCode As String, ByVal fromFields As String, ByVal ModuleName As String)
             MyBase.New(TimerIntervalMinutes, EndPoint, ProxyEndPoint, Username, Password, Domain, SiteCode)
             ' Split neither trims nor drops empty items, so "a, b,,c" gives four names: "a", " b",
@@ -27,7 +26,7 @@ Namespace Global.obsaNor
                 For Each f As String In _FromFields
                     resArr.Add(inm.GetValueField(f))
                 Next
-                outList.Add(New obsaNor.GenericImport.UnparsedRecord(resArr.ToArray(GetType(String))))
+                outList.Add(New libLockdown.GenericImport.UnparsedRecord(resArr.ToArray(GetType(String))))
             Next
             Return outList
         End Function

@@ -1,5 +1,5 @@
 Imports libLockdown
-Namespace Global.obsaNor
+Namespace Global.libLockdown
 ''' <summary>
 ''' Test double for the debit-time service. Resident state is kept in the shared
 ''' UnitTest.DebitTimeUnitTest store, keyed by Pin, not in this instance, so separate mocks see the

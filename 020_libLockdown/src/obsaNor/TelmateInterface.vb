@@ -1,8 +1,8 @@
 Imports libLockdown
 Imports clDatabase
-Imports obsaNor.TelmatePhoneInterfaceWS
+Imports libLockdown.TelmatePhoneInterfaceWS
 
-Namespace Global.obsaNor
+Namespace Global.libLockdown
 ''' <summary>
 ''' Links resident accounts here to the phone provider's service; failures are logged, and several
 ''' paths report -1 or Failure instead of throwing.

@@ -1,5 +1,5 @@
 Imports libLockdown
-Namespace Global.obsaNor
+Namespace Global.libLockdown
 ''' <summary>
 ''' These fields are shared, so every call overwrites one result; read them right after the call.
 ''' </summary>

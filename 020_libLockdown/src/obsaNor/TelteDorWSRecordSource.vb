@@ -1,12 +1,12 @@
 Imports libLockdown
-Imports obsaNor.TelteDorProxy
-Namespace Global.obsaNor
+Imports libLockdown.TelteDorProxy
+Namespace Global.libLockdown
     ''' <summary>
     ''' Calls the TelteDor service through the proxy and maps each inmate to a nineteen-field
     ''' record.
     ''' </summary>
     Public Class TelteDorWSRecordSource
-        Inherits obsaNor.GenericImport.WSRecordSource
+        Inherits libLockdown.GenericImport.WSRecordSource
 
         ''' <summary>
         ''' The property initializers read global settings once, when the instance is constructed.
@@ -58,7 +58,7 @@ Namespace Global.obsaNor
                             currentResi.Add(resi.DateArrived.ToString)
                             currentResi.Add(resi.InmateId.ToString)
 
-                            outList.Add(New obsaNor.GenericImport.UnparsedRecord(currentResi.ToArray(GetType(String))))
+                            outList.Add(New libLockdown.GenericImport.UnparsedRecord(currentResi.ToArray(GetType(String))))
                         Catch ex As Exception
                             EventLogEntry(Me.GetType, "TelteDor Resident Import: Could not import resident with ID: " & resi.AccountId & " error: " & ex.ToString, EventLogType.Error)
                         End Try

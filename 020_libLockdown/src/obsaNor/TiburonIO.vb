@@ -2,7 +2,7 @@ Imports libLockdown
 Imports System.IO
 Imports System.Globalization
 
-Namespace Global.obsaNor
+Namespace Global.libLockdown
 ''' <summary>
 ''' Imports comma-separated resident lines. Lines that match an active resident are skipped. Once
 ''' the import ends, active residents missing from the feed have their housing cleared.

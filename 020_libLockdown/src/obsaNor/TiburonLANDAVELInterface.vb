@@ -2,11 +2,10 @@ Imports libLockdown
 #Region "Imports Statements"
 
 Imports System.IO
-Imports obsaNor
 
 #End Region
 
-Namespace Global.obsaNor
+Namespace Global.libLockdown
 ''' <summary>
 ''' Reads key=value files with one field per line. The line number decides the field. _Import
 ''' accumulates across lines, and the record is committed on the last line: 22 for ADD or UPDATE, 10

@@ -1,15 +1,15 @@
 Imports libLockdown
 Imports System.Data.SqlClient
 Imports clDatabase
-Imports obsaNor.GenericImport
-Imports obsaNor.TigerServiceProxy
-Namespace Global.obsaNor
+Imports libLockdown.GenericImport
+Imports libLockdown.TigerServiceProxy
+Namespace Global.libLockdown
     ''' <summary>
     ''' Fetches the Tiger inmate roster through the proxy and maps each inmate to a sixteen-field
     ''' record.
     ''' </summary>
     Public Class TigerRecordSource
-        Inherits obsaNor.GenericImport.WSRecordSource
+        Inherits libLockdown.GenericImport.WSRecordSource
         Private _FacilityID As String
         Public Sub New(ByVal TimerIntervalMinutes As Integer, ByVal EndPoint As String, ByVal ProxyEndPoint As String, ByVal Username As String, ByVal Password As String, ByVal Domain As String, ByVal SiteCode As String, ByVal FacilityID As String)
             MyBase.New(TimerIntervalMinutes, EndPoint, ProxyEndPoint, Username, Password, Domain, SiteCode)
@@ -31,7 +31,7 @@ Namespace Global.obsaNor
             ' There is no error handling here, so a failed call or a missing inmate list
             ' propagates to the caller.
             For Each inmate As InmateV3 In response.inmates
-                outList.Add(New obsaNor.GenericImport.UnparsedRecord(InmateV3ToStringArray(inmate)))
+                outList.Add(New libLockdown.GenericImport.UnparsedRecord(InmateV3ToStringArray(inmate)))
             Next
 
             Return outList

@@ -1,5 +1,5 @@
 Imports libLockdown
-Namespace Global.obsaNor
+Namespace Global.libLockdown
 ''' <summary>
 ''' Test double for the ICS debit service. Every call is answered locally from the flags below;
 ''' token, credentials, endpoint and site ID arguments are ignored.
@@ -136,7 +136,7 @@ Public Class ZenriVioMock
         Return Response
     End Function
 
-    Public Function SetInmateStatus(Token As String, Endpoint As String, Username As String, Password As String, InmateID As String, StatusType As obsaNor.ZenriVio.StatusTypeEnum) As ZenriVio.dralaDexGenericResponse Implements IZenriVio.SetInmateStatus
+    Public Function SetInmateStatus(Token As String, Endpoint As String, Username As String, Password As String, InmateID As String, StatusType As libLockdown.ZenriVio.StatusTypeEnum) As ZenriVio.dralaDexGenericResponse Implements IZenriVio.SetInmateStatus
         Dim Response As New ZenriVio.dralaDexGenericResponse
 
         Response.ResponseCode = 0
@@ -150,7 +150,7 @@ Public Class ZenriVioMock
         Return Response
     End Function
 
-    Public Function SetInmateStatus2(Token As String, Endpoint As String, Username As String, Password As String, InmateID As String, StatusType As obsaNor.ZenriVio.StatusTypeEnum, ExternalSiteID As String) As ZenriVio.dralaDexGenericResponse Implements IZenriVio.SetInmateStatus2
+    Public Function SetInmateStatus2(Token As String, Endpoint As String, Username As String, Password As String, InmateID As String, StatusType As libLockdown.ZenriVio.StatusTypeEnum, ExternalSiteID As String) As ZenriVio.dralaDexGenericResponse Implements IZenriVio.SetInmateStatus2
         Dim Response As New ZenriVio.dralaDexGenericResponse
 
         Response.ResponseCode = 0
