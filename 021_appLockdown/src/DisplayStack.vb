@@ -284,7 +284,7 @@ Public Class DisplayStack
             Case DisplayScreenEnum.AuditPrinting : Return New ucAuditPrinting
             Case DisplayScreenEnum.BankInterestDistributionList : Return New ucBankInterestDistributionList
             Case DisplayScreenEnum.BillGroup : Return New ucBillGroup
-            Case DisplayScreenEnum.BondListing : Return CreateByName("ucBondListing")
+            Case DisplayScreenEnum.BondListing : Return New ucBondListing
             Case DisplayScreenEnum.BondPrinting : Return New ucBondPrinting
             Case DisplayScreenEnum.BondSweep : Return New ucBondSweep
             Case DisplayScreenEnum.BondSweepAdvanced : Return CreateByName("ucBondSweepAdvanced")
@@ -371,12 +371,12 @@ Public Class DisplayStack
             Case DisplayScreenEnum.VendorProducts : Return New ucINVVendorProducts
             Case DisplayScreenEnum.Vendors : Return New ucINVVendorList
             Case DisplayScreenEnum.VisitorEdit : Return New ucVisitor
-            Case DisplayScreenEnum.VisitorReports : Return CreateByName("ucVisitorReports")
+            Case DisplayScreenEnum.VisitorReports : Return New ucVisitorReports
             Case DisplayScreenEnum.VoidTransaction : Return New ucVoidTransaction
             Case DisplayScreenEnum.WorkReleaseEmployers : Return New ucEmployers
             Case DisplayScreenEnum.WorkReleasePayments : Return New ucWorkReleasePayment
             Case DisplayScreenEnum.WorkReleaseReports : Return New ucWorkReleaseReports
-            Case DisplayScreenEnum.WorkReleaseSchedule : Return CreateByName("ucWorkReleaseSchedule")
+            Case DisplayScreenEnum.WorkReleaseSchedule : Return New ucWorkReleaseSchedule
             Case DisplayScreenEnum.WRDebitCardLoad : Return CreateByName("ucWRDebitCardLoad")
             Case Else
                 Throw New ArgumentOutOfRangeException("Screen", Screen, "Unknown screen.")

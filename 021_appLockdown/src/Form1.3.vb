@@ -176,7 +176,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub _WITS_MaximumChanged(ByVal Max As Long) Handles _WITS.MaximumChanged
+    Private Sub _WITS_MaximumChanged(ByVal Max As Long) Handles _WITS.MaximumChanged, _SyrevelImport.MaximumChanged, _NetDataImport.MaximumChanged, _JalvevoLANDAVELImport.MaximumChanged, _GoldenEagleImport.MaximumChanged, _OdysseyImport.MaximumChanged, _WiseImport.MaximumChanged, _PrinebexImport.MaximumChanged, _SelridexImport.MaximumChanged, _LANDAVELImport.MaximumChanged, _TFProductImport.MaximumChanged, _VendorProductImport.MaximumChanged, _PriceListImport.MaximumChanged, _TFProductImportTC.MaximumChanged, _TFPreorderImport.MaximumChanged, _TFScanTestIO.MaximumChanged, _TCImport.MaximumChanged, _CalrevelImport.MaximumChanged, _TFUserIO.MaximumChanged
         Try
             UltraStatusBar1.Panels("Progress").ProgressBarInfo.Maximum = Max
             UltraStatusBar1.Panels("Progress").Visible = True
@@ -188,7 +188,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub _WITS_ProgressUpdate(ByVal Value As Long) Handles _WITS.ProgressUpdate
+    Private Sub _WITS_ProgressUpdate(ByVal Value As Long) Handles _WITS.ProgressUpdate, _SyrevelImport.ProgressUpdate, _NetDataImport.ProgressUpdate, _JalvevoLANDAVELImport.ProgressUpdate, _GoldenEagleImport.ProgressUpdate, _OdysseyImport.ProgressUpdate, _WiseImport.ProgressUpdate, _PrinebexImport.ProgressUpdate, _SelridexImport.ProgressUpdate, _LANDAVELImport.ProgressUpdate, _TFProductImport.ProgressUpdate, _VendorProductImport.ProgressUpdate, _PriceListImport.ProgressUpdate, _TFProductImportTC.ProgressUpdate, _TFPreorderImport.ProgressUpdate, _TFScanTestIO.ProgressUpdate, _TCImport.ProgressUpdate, _CalrevelImport.ProgressUpdate, _TFUserIO.ProgressUpdate
         Try
             UltraStatusBar1.Panels("Progress").ProgressBarInfo.Value = Value
             UltraStatusBar1.Refresh()
@@ -197,6 +197,10 @@ Partial Public Class Form1
             If Value >= UltraStatusBar1.Panels("Progress").ProgressBarInfo.Maximum - 1 Then UltraStatusBar1.Panels("Progress").Visible = False
         Catch ex As Exception
         End Try
+    End Sub
+
+    Private Sub _QuickBooksImport_ResidentsNotFound(ByVal ResidentList As ArrayList) Handles _QuickBooksImport.ResidentsNotFound
+        MessageBox.Show("These QuickBooks residents were not found:" & vbCrLf & String.Join(vbCrLf, ResidentList.ToArray()), "Residents Not Found")
     End Sub
 
     ''' <summary>

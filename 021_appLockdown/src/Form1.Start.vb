@@ -57,6 +57,10 @@ Partial Public Class Form1
             Case "TogglePrintingOn"
                 GlobalSettings.UserOptions.AllowSystemPrinting() = True
                 ShowPrintingToggle()
+            Case "InterfaceError"
+                MsgBox(_InterfaceErrorMessage, MsgBoxStyle.Exclamation, "Interface Error")
+            Case "LOFTSMessage"
+                MsgBox(UltraStatusBar1.Panels("LOFTSMessage").Text, MsgBoxStyle.Exclamation, "LOFTS Error")
         End Select
     End Sub
 

@@ -190,10 +190,10 @@ Public Class OMRScan
             While GetMoreData
                 e = myScanMgr.BlockForScannerEvent
                 Select Case e
-                    Case L_EVENTTYPES_ENUM.L_EVENTTYPES_SHEET
+                    Case L_EVENTTYPES_ENUM.L_EVENTTYPE_SHEETATPRINTHEAD
                         Dim SheetO As SheetOutput
                         SheetO = myScanMgr.GetSheetOutput
-                    Case L_EVENTTYPES_ENUM.L_EVENTTYPES_DOC
+                    Case L_EVENTTYPES_ENUM.L_EVENTTYPE_DOCCOMPLETE
                         Dim DocO As DocOutput
                         DocO = myScanMgr.GetDocOutput
                     Case L_EVENTTYPES_ENUM.L_EVENTTYPES_STATE
@@ -333,6 +333,17 @@ Public Class OMRScan
             MsgBox("ConfigScanner Failed" & vbCrLf & e.Message & " #(" & Hex(e.ErrorCode) & ")")
         End Try
     End Function
+    ''' <summary>
+    ''' Configures the scanner on the port and keeps the configuration it reports in the user
+    ''' options, for LoadConfig at the next start.
+    ''' </summary>
+    Public Sub AutoConfigure(ByVal Port As L_PORT_ENUM)
+        Dim Scanner As Scanner = ConfigScanner(Port)
+        If Scanner IsNot Nothing Then
+            Dim HwConfig As HardwareConfig = Scanner.GetScannerConfig
+            SaveScanSettings(HwConfig, Port)
+        End If
+    End Sub
     Public Function ManualConfigScanner(ByVal Port As L_PORT_ENUM, ByRef hwConfig As IHardwareConfig) As Scanner
         Try
             myScanMgr.ConfigureScanner(Port, hwConfig)

@@ -41,7 +41,7 @@ Partial Public Class frmAdminOptions
 				Try
 					' This only warns. The TRIP import below runs whichever button is pressed,
 					' because the dialog result is not read.
-					If Not Globals.GlobalSettings.UserOptions.DebtTransferExportEnabled = True OrElse Not Globals.GlobalSettings.UserOptions.DebtExportFormat = DebtExportFormatEnum.TRIP Then
+					If Not Globals.GlobalSettings.UserOptions.DebtTransferExportEnabled = True OrElse Not Globals.GlobalSettings.UserOptions.DebtExportFormat = DebtExportFormat.TRIP Then
 						MsgBox("The TRIP Debt Export must be fully set up in order for this debt conversion to occur correctly.  Please check your settings and try again.", vbOKCancel)
 					End If
 

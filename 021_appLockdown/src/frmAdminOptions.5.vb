@@ -960,7 +960,7 @@ Partial Public Class frmAdminOptions
             ' the posting export below, is read without a selection check. Each of these must have
             ' an item selected, or the save stops at the Catch.
             Globals.GlobalSettings.UserOptions.OnsiteInvExportRestrictionID = cmbOnsiteInvExportRestriction.SelectedItem.DataValue
-            Globals.GlobalSettings.UserOptions.DefaultOnsiteInvExportFormat = CType(cmbOnsiteInvExportFormat.SelectedItem.DataValue, OptionEnums.OrderFormatEnum)
+            Globals.GlobalSettings.UserOptions.DefaultOnsiteInvExportFormat = CType(cmbOnsiteInvExportFormat.SelectedItem.DataValue, TFOrderIO.OrderFormatEnum)
             Globals.GlobalSettings.UserOptions.OnsiteInvExportAltSiteCode = txtOnsiteInvExportAltSiteCode.Text
 
             Globals.GlobalSettings.UserOptions.PostingDetailExportEnabled = chkExportPostingDetails.Checked

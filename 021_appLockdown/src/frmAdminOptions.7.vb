@@ -297,7 +297,7 @@ Partial Public Class frmAdminOptions
             Try
 
                 ' The connection targets the selected site's database, not the logged-in one.
-                Dim clAccessDB As New clDatabase.Database(clDatabase.DataProviderType.SqlClient, libLockdown.Globals.GlobalSettings.StationConfig.DBConnectString(tfsSite.DBName))
+                Dim clAccessDB As New clDatabase.Database(clDatabase.DataProviderType.SQLSERVER, libLockdown.Globals.GlobalSettings.StationConfig.DBConnectString(tfsSite.DBName))
 
                 'Check Offsite Backups enabled
                 Dim SQLQuery As String = "SELECT Value FROM REGISTRY WHERE NAME = 'EnableOffsiteBackups'"
@@ -618,7 +618,7 @@ Partial Public Class frmAdminOptions
                 ' logged-in site.
                 tfsSite = cmbActiveSites.SelectedItem.DataValue
 
-                Dim accessDB As New clDatabase.Database(clDatabase.DataProviderType.SqlClient,
+                Dim accessDB As New clDatabase.Database(clDatabase.DataProviderType.SQLSERVER,
                                                      libLockdown.Globals.GlobalSettings.StationConfig.DBConnectString(tfsSite.DBName))
                 ' Closing square brackets are doubled so the name stays one bracketed identifier
                 ' even if it contains "]". For example, a]b becomes [a]]b].

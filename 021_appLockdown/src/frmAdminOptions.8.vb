@@ -286,13 +286,13 @@ Partial Public Class frmAdminOptions
 			' The stored priority is read by the hash of the control's name. A value that matches
 			' no case leaves the icon without an image.
 			Select Case GlobalSettings.Registry.GetSettingPriorityDB(GlobalSettings.UserOptions.ControlHash(Control.Name), GlobalSettings.Database)
-				Case Priority.USER_MASTER
+				Case Priority.User
 					icon.Image = picPriorityUserMaster.Image
-				Case Priority.FACILITY_MASTER
+				Case Priority.Facility
 					icon.Image = picPriorityFacilityMaster.Image
-				Case Priority.STATION_MASTER
+				Case Priority.Station
 					icon.Image = picPriorityStationMaster.Image
-				Case Priority.GLOBAL_MASTER
+				Case Priority.[Global]
 					icon.Image = picPriorityGlobalMaster.Image
 				Case Priority.NONE_MASTER
 					icon.Image = picPriorityNoneMaster.Image
@@ -376,13 +376,13 @@ Partial Public Class frmAdminOptions
 
 		Select Case frmEditPriority.SelectedPriority
 
-			Case Priority.USER_MASTER
+			Case Priority.User
 				pic.Image = picPriorityUserMaster.Image
-			Case Priority.STATION_MASTER
+			Case Priority.Station
 				pic.Image = picPriorityStationMaster.Image
-			Case Priority.FACILITY_MASTER
+			Case Priority.Facility
 				pic.Image = picPriorityFacilityMaster.Image
-			Case Priority.GLOBAL_MASTER
+			Case Priority.[Global]
 				pic.Image = picPriorityGlobalMaster.Image
 
 		End Select

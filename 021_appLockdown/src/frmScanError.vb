@@ -20,7 +20,7 @@ Public Class frmScanError
 
   Private Sub cmdScan_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdScan.Click
     ' Rescan needs the operator to fix the scanner problem first, as the help text says.
-    myScanMgr.ReportScanErrRes(ScanToolsPlusLink.L_SCANERROR_RESOLUTION_ENUM.L_RESCAN_SHEET)
+    myScanMgr.ReportScanErrRes(ScanToolsPlusLink.L_SCANERROR_RESOLUTION_ENUM.L_SCANERROR_RESOLUTION_RESCAN)
     Me.Close()
   End Sub
 

@@ -102,7 +102,7 @@ Public Class frmStationConfig
             Dim pReply As Boolean = False
             Dim Reply As String = String.Empty
             Try
-                Dim db As New clDatabase.Database(clDatabase.DataProviderType.Sql, GlobalSettings.StationConfig.DBConnectString())
+                Dim db As New clDatabase.Database(clDatabase.DataProviderType.SQLSERVER, GlobalSettings.StationConfig.DBConnectString())
                 db.Attach("TFSites", GlobalSettings.StationConfig.ServerDatabaseFolder & "\TFSites.mdf", GlobalSettings.StationConfig.ServerDatabaseFolder & "\TFSites.ldf")
             Catch ex As Data.SqlClient.SqlException
                 For Each Err As System.Data.SqlClient.SqlError In ex.Errors
@@ -113,7 +113,7 @@ Public Class frmStationConfig
                 Next
                 If pReply Then
                     libLockdown.Globals.GlobalSettings.StationConfig.SetNewSqlPassword()
-                    Dim db As New clDatabase.Database(clDatabase.DataProviderType.Sql, GlobalSettings.StationConfig.DBConnectString())
+                    Dim db As New clDatabase.Database(clDatabase.DataProviderType.SQLSERVER, GlobalSettings.StationConfig.DBConnectString())
                     db.Attach("TFSites", GlobalSettings.StationConfig.ServerDatabaseFolder & "\TFSites.mdf", GlobalSettings.StationConfig.ServerDatabaseFolder & "\TFSites.ldf")
                 Else
                     Throw ex
@@ -121,7 +121,7 @@ Public Class frmStationConfig
             Finally
                 Dim pExists As Boolean = False
                 Try
-                    Dim db As New clDatabase.Database(clDatabase.DataProviderType.Sql, GlobalSettings.StationConfig.DBConnectString())
+                    Dim db As New clDatabase.Database(clDatabase.DataProviderType.SQLSERVER, GlobalSettings.StationConfig.DBConnectString())
                     pExists = db.GetDatabaseExists("TFSites")
                 Catch ex As Exception
 
@@ -140,7 +140,7 @@ Public Class frmStationConfig
         Else
 
             Try
-                Dim db As New clDatabase.Database(clDatabase.DataProviderType.Sql, GlobalSettings.StationConfig.DBConnectString())
+                Dim db As New clDatabase.Database(clDatabase.DataProviderType.SQLSERVER, GlobalSettings.StationConfig.DBConnectString())
                 db.TestConnection()
             Catch ex As Data.SqlClient.SqlException
                 Dim pFailed As Boolean = False
@@ -152,7 +152,7 @@ Public Class frmStationConfig
                 Next
                 If pFailed Then
                     libLockdown.Globals.GlobalSettings.StationConfig.SetNewSqlPassword()
-                    Dim db As New clDatabase.Database(clDatabase.DataProviderType.Sql, GlobalSettings.StationConfig.DBConnectString())
+                    Dim db As New clDatabase.Database(clDatabase.DataProviderType.SQLSERVER, GlobalSettings.StationConfig.DBConnectString())
                     db.TestConnection()
                 Else
                     Throw ex

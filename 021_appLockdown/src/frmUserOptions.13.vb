@@ -188,7 +188,7 @@ Partial Public Class frmUserOptions
                     ctrl.Image = picPriorityStationMaster.Image
                 Case clDatabase.Registry.Priority.User
                     ctrl.Image = picPriorityUserMaster.Image
-                Case clDatabase.Registry.Priority.None
+                Case clDatabase.Registry.Priority.NoneAssigned
                     ctrl.Image = picPriorityNoneMaster.Image
             End Select
 

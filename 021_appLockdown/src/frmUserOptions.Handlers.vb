@@ -42,6 +42,15 @@ Partial Public Class frmUserOptions
     Private Sub cmdPosPayTempPath_Click(sender As Object, e As EventArgs) Handles cmdPosPayTempPath.Click
         BrowseFile(txtPositivePayTemplate, "All Files (*.*)|*.*", "*.*")
     End Sub
+    ''' <summary>Checks the positive pay template file and shows what is wrong with it.</summary>
+    Private Sub btnValidatePosPay_Click(sender As Object, e As EventArgs) Handles btnValidatePosPay.Click
+        Dim errors As String = ""
+        If New PositivePayTemplateImporter().Validate(errors, txtPositivePayTemplate.Text) Then
+            MsgBox("The positive pay template is valid.")
+        Else
+            MsgBox("The positive pay template has errors:" & vbCrLf & errors, MsgBoxStyle.Exclamation)
+        End If
+    End Sub
     Private Sub cmdAddLogo_Click(sender As Object, e As EventArgs) Handles cmdAddLogo.Click
         BrowseFile(txtInvoiceLogoPath, "Images (*.bmp;*.jpg;*.gif;*.png)|*.bmp;*.jpg;*.gif;*.png", "*.bmp")
     End Sub

@@ -118,10 +118,8 @@ nmDefaultPrivilegeLevel
 chkSigSerial
 chkEnableTransactionTagging
 txtDebitCode
-cmbDefaultTransactionGridSpan
-lblDefaultTransactionGridSpan
-txtPPAreaCode
-lblPPAreaCode
+lblDefaultTransactionGridSpan cmbDefaultTransactionGridSpan
+lblPPAreaCode txtPPAreaCode
 chkPreFillCCAgreement
 nmMedSavingsAmount
 UltraLabel286 UltraLabel287 UltraLabel288 nmMedSavingsPercent
@@ -173,8 +171,7 @@ cmbTrustBankAccount
 chkPhoneCheckRestrictions
 chkCheckPrintAddress
 chkPrintDuplicateCheck
-UltraLabel166 cmdCheckSignatureBrowse
-txtCheckSignaturePath
+UltraLabel166 txtCheckSignaturePath cmdCheckSignatureBrowse
 lblPositivePay
 chkSkipRestrictionCheckOnScan
 chkCommissaryShowSignature
@@ -188,9 +185,7 @@ chkUnclearedChecks
 chkReleaseCheckDebtOverride
 chkImportACHReimbursements
 chkPGPEncryptFile
-txtPGPKey
-lblPGPKey
-btnPGPAppDataSelector
+lblPGPKey txtPGPKey btnPGPAppDataSelector
 lblPGPAppData
 txtPGPAddData
 UltraLabel258 lblTestSignature picStationOnly25
@@ -204,30 +199,24 @@ chkPrintWindowReceiptWithCheck
 chkAdvancedBondsDefaultChecked
 lblRBCPositivePayHeader
 txtRBCPositivePayHeader
-nmMinBalanceForCheckRelease
-lblMinBalanceForCheckRelease
+lblMinBalanceForCheckRelease nmMinBalanceForCheckRelease
 chkSettlementCommentOverride
 chkSaveCheckComment
 chkSaveCheckNumber
-cmdCheckLogoImagePath
-txtCheckLogoImagePath
+txtCheckLogoImagePath cmdCheckLogoImagePath
 UltraLabel364 chkCheckForCountsOnCredit
 chkRequireSignatureForProperty
-cmdACHImportFolder
-txtACHImportFolder
-lblACHImportFolder
+lblACHImportFolder txtACHImportFolder cmdACHImportFolder
 chkResidentSignatureLine
 chkEnableSecondPropertySignature
 chkUseAchSettlements
 UltraLabel38 cmbACHSettlementFund
 ddlACHPhoneTimeFund
 chkCheckMemoCanGrow
-txtCheckMemoHeight
-lblCheckMemoHeight
+lblCheckMemoHeight txtCheckMemoHeight
 UltraCheckEditor1
 chkHideCheckReceiptCheckNumber
-txtWELSALIXBankID
-lblWELSALIXBankID
+lblWELSALIXBankID txtWELSALIXBankID
 chkCalculatePropertyOnRestrictionChecks
 pnlPosPayTemplate
 chkWebServiceImportACHReimbursements
@@ -268,15 +257,13 @@ chkICSPhoneTimeInterface
 ddlPhoneFund
 UltraLabel190 lblPhoneCardImport
 cmbPhoneCardGroups
-UltraLabel185 UltraLabel239 cmdICSPhoneTimeFolder
-txtICSPhoneTimeFolder
+UltraLabel185 UltraLabel239 txtICSPhoneTimeFolder cmdICSPhoneTimeFolder
 txtICSPhoneTimeFTPPassword
 txtICSPhoneTimeFTPUser
 UltraLabel240 UltraLabel241 UltraLabel242 txtICSPhoneTimeFTPServer
 chkICSExportPINs
 chkCalbemexDebitCards
-txtCalbemexProductFilter
-lblCalbemexProductFilter
+lblCalbemexProductFilter txtCalbemexProductFilter
 lblGenerateCalbemexPINs
 chkSortPhoneCardsByBatch
 chkEnablePhoneTimeRefunds
@@ -508,15 +495,14 @@ chkBlindReceiptHousingLocations
 chkEmailNotificationReceiptInfo
 UltraLabel17 UltraLabel35 txtMaxOrderVerifyReceiptAge
 chkMoneyReceiptsDebtOverride")
-        Place(UltraTabPageControl8, "Debt", "Debt & Billing", "
+        Place(UltraTabPageControl8, "Debt", "Debt && Billing", "
 nmBillFund
 nmBillRes
 chkBillRes
 chkBillFund
 chkDuplicateBillWarnings
-UltraLabel71 UltraLabel72 cmdDebtLetterHeader
-txtDebtLetterHeader cmdDebtLetterFooter
-txtDebtLetterFooter
+UltraLabel71 UltraLabel72 txtDebtLetterHeader cmdDebtLetterHeader
+txtDebtLetterFooter cmdDebtLetterFooter
 chkDebtLetterTransactions
 chkDebtLetterAtRelease
 chkCashDebtOverride
@@ -527,8 +513,7 @@ UltraLabel66 chkIndIgnoreDebtPayments
 UltraLabel140 cmbDebtCollectionAgencyFund
 chkEnableDebtCollectionExport
 UltraLabel145 cmbDebtTransferFormat
-UltraLabel146 cmdDebtExportPath
-txtDebtExportFolder
+UltraLabel146 txtDebtExportFolder cmdDebtExportPath
 cmbATMCollectionRestriction
 UltraLabel150 cmbATMCollectionFund
 UltraLabel171 cmbBillAcceptorPort
@@ -557,8 +542,7 @@ UltraLabel284 chkDebtLetterAddressOnly
 chkAutoDebtWriteoffAtRelease
 chkMedicalSavingsPayDebtOnRelease
 chkDOCOnResidentCollections
-nmTRIPDebtOlderThan
-lblTRIPDebtOlderThan
+lblTRIPDebtOlderThan nmTRIPDebtOlderThan
 chkExtraFieldsOnAgingDebtReport
 UltraLabel376 chkEnablePaymentPlans
 txtPaymentPlanHeaderFile
@@ -566,21 +550,19 @@ UltraLabel384 cmbFeeAchFund
 UltraLabel385 UltraLabel388 UltraLabel389 UltraLabel390 UltraLabel391 UltraLabel392 UltraLabel393 UltraLabel394 UltraLabel395 UltraLabel396 UltraLabel397 UltraLabel398 UltraLabel399 UltraLabel400 UltraLabel401 txtSecondDebtLetterHeader
 chkEnableSecondDebtLetter
 nmSecondDebtLetterMinimum
-cmdThirdDebtLetterFooterFile
-txtThirdDebtLetterFooter cmdThirdDebtLetterHeaderFile
-txtThirdDebtLetterHeader
+txtThirdDebtLetterFooter cmdThirdDebtLetterFooterFile
+txtThirdDebtLetterHeader cmdThirdDebtLetterHeaderFile
 chkEnableThirdDebtLetter
-cmdSecondDebtLetterFooterFile
-txtSecondDebtLetterFooter cmdSecondDebtLetterHeaderFile
+txtSecondDebtLetterFooter cmdSecondDebtLetterFooterFile
+cmdSecondDebtLetterHeaderFile
 nmThirdDebtLetterMinimum
 nmThirdDebtLetterCutoff
 nmSecondDebtLetterCutoff
 chkNewPaymentPlanOnNewDebt
-cmdAdditionalDebtLetterFooterFile
-txtAdditionalDebtLetterFTR cmdAdditionalDebtLetterHeaderFile
-txtAdditionalDebtLetterHDR cmdMissingPaymentFooterFile
-txtMissingPaymentFooter cmdMissingPaymentHeaderFile
-txtMissingPaymentHeader
+txtAdditionalDebtLetterFTR cmdAdditionalDebtLetterFooterFile
+txtAdditionalDebtLetterHDR cmdAdditionalDebtLetterHeaderFile
+txtMissingPaymentFooter cmdMissingPaymentFooterFile
+txtMissingPaymentHeader cmdMissingPaymentHeaderFile
 UltraLabel409 UltraLabel410 UltraLabel411 dtLastRemittanceDate
 lblLastRemittanceDateEdit
 lblLastRemittanceDate
@@ -604,8 +586,7 @@ cmbDebtExcludeResidentsByRestriction
 lblRemitCutOffDateEdit
 UltraLabel43 dtRemittCutOffDate
 txtSupervisionLetterFTR
-UltraLabel83 cmdSupervisionLetterHeaderFile
-txtSupervisionLetterHDR
+UltraLabel83 txtSupervisionLetterHDR cmdSupervisionLetterHeaderFile
 UltraLabel84 UltraLabel85 cmdSupervisionLetterFooterFile
 UltraLabel86 chkAllowMultipleRemittances
 chkDebtLetterOnAutoClose
@@ -626,8 +607,7 @@ chkEnableDebtCollectionVoids
 cmbWorkReleaseFeeFund
 nmWRMaxFeePercent
 cmbPerDiemFeeFund
-cmdUnclaimedFundsLetterTemplate
-txtUnclaimedFundsLetterTemplate
+txtUnclaimedFundsLetterTemplate cmdUnclaimedFundsLetterTemplate
 UltraLabel231 chkTripDebtAttachment
 chkATMDisplayAdmitKitDebt
 UltraLabel320 UltraLabel321 nmCCFeeMin
@@ -684,8 +664,7 @@ nmInvoiceReference
 UltraLabel367 lblCommissary1CustomerCode
 lblEditInvoiceReference
 txtCommissary1CustomerCode
-btnInvoiceExportFolder
-txtInvoiceExportFolder
+txtInvoiceExportFolder btnInvoiceExportFolder
 lblInvoiceExportDirectory
 nmPullSheetLocationFilter
 chkEnableCommissaryInvoiceEmails
@@ -724,7 +703,7 @@ chkEstimateTaxOnCommissionsReports
 txtWebCommissaryCCCode
 UltraLabel49 tmVendingPostTime
 UltraLabel50 UltraLabel57 nmProductCacheDuration")
-        Place(UltraTabPageControl10, "Kiosk", "Kiosk & Devices", "
+        Place(UltraTabPageControl10, "Kiosk", "Kiosk && Devices", "
 cmbScanPort
 UltraLabel44 cmbCashDrawers
 lblCashDrawerEdit
@@ -783,7 +762,7 @@ UltraLabel104 txtScanPath cmdScanPath
 chkScanFromFile
 cmbScanFormat
 chkDebitCardBarcodeScanner")
-        Place(UltraTabPageControl12, "Release", "Release & Work", "
+        Place(UltraTabPageControl12, "Release", "Release && Work", "
 nmReleaseFund
 nmReleaseRes
 chkReleaseRes
@@ -824,8 +803,7 @@ UltraLabel346 UltraLabel347 nmAltIndigentBalanceMaxPeriod
 chkRequirePayrollBeforeRelease
 chkDisableTransactionsClosedAccounts
 chkWriteOffTaggedTransOnRelease
-cmbLessthanMinBalanceRelease
-lblLessthanMinBalanceRelease
+lblLessthanMinBalanceRelease cmbLessthanMinBalanceRelease
 UltraLabel405 UltraLabel408 nmAlternateIndigentBookinDays
 chkRemoveRestrictionsOnRelease
 chkICSWebServiceReattemptFailedReleases
@@ -839,8 +817,7 @@ chkEnablePaychecksClosedResidents
 UltraLabel213 UltraLabel214 UltraLabel215 nmWRPerDiemRate
 UltraLabel218 nmMinReleaseBalance
 UltraLabel219 nmPerDiemSelfRate
-cmbResidentWorkerFund
-lblResidentWorkerFund
+lblResidentWorkerFund cmbResidentWorkerFund
 chkRemoveSSNDOBFromPerDiemReport
 nmAltIndigentBalance
 UltraLabel341 UltraLabel342 UltraLabel343 UltraLabel344 UltraLabel345 nmIndigentMaxBalancePeriod
@@ -870,8 +847,7 @@ chkPlayActualBalance
 cmbGeneralFund
 UltraLabel232 cmbOverShortFund
 cmbWeeklyRestriction
-cmbDebitFund
-lblDebitFund
+lblDebitFund cmbDebitFund
 lblDebitFundEdit
 chkDebitCardsEnabled
 chkEnableAgencyTracking
@@ -900,8 +876,7 @@ chkHomeWAVWSDebitTransferEnabled
 UltraLabel181 UltraLabel223 chkManualMoneyInput
 chkShowBalance
 chkMoneyAddInterface
-cmbPrimaryResidentRestriction
-lblPrimaryResidentRestriction
+lblPrimaryResidentRestriction cmbPrimaryResidentRestriction
 chkAgencySelect
 UltraLabel307 cmbCommissionFund
 UltraLabel340 cmbAltIndBalPaymentFund
@@ -915,8 +890,7 @@ UltraLabel63 txtCustImportFolder cmdCustImportFolder
 UltraLabel115 chkPromptResidentImports
 chkImportStatement
 UltraLabel193 UltraLabel194 chkEmailNotification
-cmdResidentPhotoFolder
-txtResidentPhotoFolder
+txtResidentPhotoFolder cmdResidentPhotoFolder
 txtAutoDriveMappingPath
 chkTelerusInterface
 chkCysaRiaInterface
@@ -931,13 +905,11 @@ UltraLabel358 UltraLabel359 txtTelmateWSDebitPass
 UltraLabel360 txtTelmateWSDebitUserName
 UltraLabel361 txtTelmateWSDebitEndpoint
 chkFirstCitizensPreventWeekendExport
-nmTelerusExportfrequency
-lblTelerusExportFrequency
+lblTelerusExportFrequency nmTelerusExportfrequency
 UltraLabel16 txtICSExternalSiteID
 chkEnableRelianceDebitInterface
 UltraLabel79 lblPPExportFolder
-cmdPPExportPath
-txtPPExportFolder
+txtPPExportFolder cmdPPExportPath
 chkEnableLegacyInmateService
 chkICSWebServiceExportSSNAsPin
 chkICSWebServiceExportPins
@@ -945,8 +917,7 @@ chkEnableICSWebServiceInterface
 chkICSWebServiceExportLocations
 UltraLabel101 txtPartnerSupportEmail
 chkEnableAutoExport
-cmdTransactionPicturePath
-txtTransactionPicturePath
+txtTransactionPicturePath cmdTransactionPicturePath
 chkICSSyncEnabled
 chkRenmerenUseFinancialInterfaceID
 chkTurnkeyWSDebitInterfaceEnabled
@@ -982,11 +953,10 @@ txtInfinityDebitPassword
 txtInfinityDebitUserID
 chkEnableUserAssignedEntities
 UltraLabel22 chkDRABEVOAddSecurityPins
-cmdLogDirectory
-txtLogDirectory
+txtLogDirectory cmdLogDirectory
 chkPermissionPrinting
 chkEnableVisitationLog")
-        Place(UltraTabPageControl19, "Printing", "Printing & Reports", "
+        Place(UltraTabPageControl19, "Printing", "Printing && Reports", "
 UltraLabel30 txtMainImageFilename cmdMainImageSelect
 chkhasTransportPrinter
 txtReportFooter
@@ -994,8 +964,7 @@ UltraLabel142 txtReportFooterSize
 cmbDefaultPrinter
 nmLogoffMinutes
 chkAltHousingReport
-cmdCustomHeaderImage
-txtCustomHeaderImage
+txtCustomHeaderImage cmdCustomHeaderImage
 chkPrintWithPDF
 chkShowPrinterToggle
 chkISBAReporting
@@ -1048,8 +1017,7 @@ txtPropertyDisclaimer1
 nmProviderIDOverride
 UltraLabel14 UcGTLVACIIDLength
 chkGTLVACIResidentIDPaddingEnabled
-txtPMJFacilityID
-lblPMJFacilityID
+lblPMJFacilityID txtPMJFacilityID
 chkPMJIncludeFacilityID
 cmbResidentWristbandIDType
 chkInmateVisitationInformation
@@ -1076,7 +1044,7 @@ chkEnableAutomaticSiteCodes")
         ' The search, history, priority and facility links, and the form's buttons.
         Dim x As Integer = 8
         For Each c As Control In New Control() {txtSearch, cmdSearch, lblHistory, cmdEditPriorities, lblFacilityName, lblFacilityEdit}
-            SizeFor(c, c)
+            SizeFor(c, c, False)
             c.Width = If(c Is cmdSearch, 26, If(c Is txtSearch, 180, 140))
             c.Location = New Point(x, 686)
             c.Anchor = AnchorStyles.Bottom Or AnchorStyles.Left
@@ -1105,21 +1073,28 @@ chkEnableAutomaticSiteCodes")
 
     ''' <summary>
     ''' Puts the rows on Page (two columns on a tab page, one in a group) and, for a tab page, adds
-    ''' its tab under Key.
+    ''' its tab under Key. A row's main control is its first one that is not a label; the labels
+    ''' before it are its caption (a plain label is made when an input has none).
     ''' </summary>
     Private Sub Place(Page As Control, Key As String, Caption As String, Rows As String)
         Dim lines As String() = Rows.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)
         Dim perColumn As Integer = Math.Max(1, CInt(Math.Ceiling(lines.Length / If(Key Is Nothing, 1, 2))))
         Dim top As Integer = If(Key Is Nothing, 20, 8)
-        Dim y As Integer = top, bottom As Integer = top
+        Dim y As Integer = top
+        Dim bottom As Integer = top
         For i As Integer = 0 To lines.Length - 1
             If i Mod perColumn = 0 Then y = top
-            Dim row As Control() = lines(i).Split(" "c).Select(Function(n) _layoutControls(n)).ToArray()
-            Dim main As Control = If(row.FirstOrDefault(Function(c) Not IsCaption(c)), row.Last())
+            Dim row As List(Of Control) = lines(i).Split(" "c).Select(Function(n) _layoutControls(n)).ToList()
+            Dim main As Control = If(row.FirstOrDefault(Function(c) Not IsLabel(c)), row.Last())
+            Dim captions As Integer = row.IndexOf(main)
+            If captions = 0 AndAlso IsInput(main) Then
+                row.Insert(0, New Label With {.Text = Humanize(main.Name) & ":", .Size = New Size(200, 20)})
+                captions = 1
+            End If
             Dim x As Integer = 8 + (i \ perColumn) * 550
             Dim height As Integer = 0
             For Each c As Control In row
-                SizeFor(c, main)
+                SizeFor(c, main, row.IndexOf(c) < captions)
                 c.Location = New Point(x, y)
                 Page.Controls.Add(c)
                 If c.Width > 0 Then x += c.Width + 4
@@ -1138,27 +1113,31 @@ chkEnableAutomaticSiteCodes")
         End If
     End Sub
 
-    Private Shared Function IsCaption(c As Control) As Boolean
-        Return Regex.IsMatch(c.Name, "^(UltraLabel|Label)\d+$")
+    Private Shared Function IsLabel(c As Control) As Boolean
+        Return TypeOf c Is Infragistics.Win.Misc.UltraLabel OrElse TypeOf c Is Label
     End Function
 
-    ''' <summary>Size and text of a control by its type; a row's first caption names its main control.</summary>
-    Private Sub SizeFor(c As Control, main As Control)
+    Private Shared Function IsInput(c As Control) As Boolean
+        Return TypeOf c Is Infragistics.Win.UltraWinEditors.UltraTextEditor OrElse TypeOf c Is Infragistics.Win.UltraWinEditors.UltraComboEditor OrElse TypeOf c Is Infragistics.Win.UltraWinMaskedEdit.UltraMaskedEdit OrElse TypeOf c Is Infragistics.Win.UltraWinSchedule.UltraCalendarCombo OrElse TypeOf c Is TextBox
+    End Function
+
+    ''' <summary>Size and text of a control by its type; a row's first unnamed caption names its main control.</summary>
+    Private Sub SizeFor(c As Control, main As Control, Caption As Boolean)
         Select Case True
-            Case IsCaption(c)
-                Dim captions As Boolean = Not (TypeOf main Is Infragistics.Win.UltraWinEditors.UltraCheckEditor OrElse TypeOf main Is Infragistics.Win.Misc.UltraLabel OrElse TypeOf main Is Panel OrElse TypeOf main Is GroupBox)
-                If captions AndAlso c.Text = "" AndAlso _captioned.Add(main) Then
+            Case Caption
+                If c.Text = "" AndAlso Not Regex.IsMatch(c.Name, "^(UltraLabel|Label)\d+$") Then
+                    c.Text = Humanize(c.Name) & ":"
+                ElseIf c.Text = "" AndAlso (IsInput(main) OrElse TypeOf main Is ucIntegerEdit) AndAlso _captioned.Add(main) Then
                     c.Text = Humanize(main.Name) & ":"
-                    c.Size = New Size(200, 20)
-                ElseIf c.Text = "" Then
-                    c.Size = New Size(0, 20)
                 End If
+                c.Size = New Size(If(c.Text = "", 0, 200), 20)
+            Case IsLabel(c)
+                c.Text = Humanize(c.Name)
+                c.Size = New Size(300, 20)
+                If c.Name.StartsWith("lnk") OrElse c.Name.EndsWith("Edit") Then c.ForeColor = Color.Blue : c.Cursor = Cursors.Hand
             Case TypeOf c Is Infragistics.Win.UltraWinEditors.UltraCheckEditor
                 c.Text = Humanize(c.Name)
                 c.Size = New Size(If(c Is main, 360, 24), 20)
-            Case TypeOf c Is Infragistics.Win.Misc.UltraLabel
-                c.Text = Humanize(c.Name)
-                c.Size = New Size(300, 20)
             Case TypeOf c Is Infragistics.Win.Misc.UltraButton
                 c.Text = If(c Is main, Humanize(c.Name), "...")
                 c.Size = New Size(If(c Is main, 200, 26), 22)
@@ -1183,7 +1162,7 @@ chkEnableAutomaticSiteCodes")
 
     ''' <summary>"chkEnableHolds" gives "Enable Holds".</summary>
     Private Shared Function Humanize(Name As String) As String
-        Dim s As String = Regex.Replace(Name, "^(chk|cmb|cmd|btn|txt|nm|lbl|lnk|tm|dt|pic|grp|pnl|uc)(?=[A-Z0-9])", "", RegexOptions.IgnoreCase)
+        Dim s As String = Regex.Replace(Name, "^(chk|cmb|cmd|btn|txt|nm|lbl|lnk|tm|tim|dt|ddl|pic|grp|pnl|uc)(?=[A-Z0-9])", "", RegexOptions.IgnoreCase)
         Return Regex.Replace(s, "(?<=[a-z0-9])(?=[A-Z])|(?<=[A-Z])(?=[A-Z][a-z])", " ")
     End Function
 

@@ -9,10 +9,10 @@ Imports libLockdown.Globals
 ''' </summary>
 Public Module modPrinting
 
-    ''' <summary>The values of libLockdown's ViewPrintEnum, which the library's callers share.</summary>
+    ''' <summary>The same values as libLockdown's ViewPrintEnum.</summary>
     Public Enum ViewPrintEnum
-        View = libLockdown.ViewPrintEnum.View
-        Print = libLockdown.ViewPrintEnum.Print
+        View = 0
+        Print = 1
     End Enum
 
     Public Enum enumSortType

@@ -172,7 +172,16 @@ Partial Module modReports
         ShowTitled(Destination, Report, "Deposits", PeriodSubTitle(StartDate, EndDate, BankAccountID))
     End Sub
 
-    Public Sub RunCheckListing(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date, ByVal UseBookingID As Boolean, ByVal Data As List(Of CheckListingData))
+    ''' <summary>The money receipts that make up one bank deposit.</summary>
+    Public Sub RunDepositReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal DepositTransactionID As Long)
+        Dim Report As New rptDepositDetails
+        Dim Receipts As New TransactionList
+        Receipts.DBFind(True, TransactionList.DBFindEnum.TransBankDeposit, DepositTransactionID)
+        Report.Transactions = Receipts
+        ShowTitled(Destination, Report, "Deposit Details", "Deposit " & DepositTransactionID)
+    End Sub
+
+    Public Sub RunCheckListing(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date, ByVal UseBookingID As Boolean, ByVal Data As List(Of libLockdown.CheckListingData))
         ShowTitled(Destination, New rptCheckListing With {.Data = Data, .UseBookingID = UseBookingID}, "Check Listing", TransactionSubtitle(StartDate, EndDate))
     End Sub
 
@@ -258,7 +267,7 @@ Partial Module modReports
         ShowTitled(Destination, Report, "Resident Summary", PeriodSubTitle(StartDate, EndDate, BankAccountID))
     End Sub
 
-    Public Sub RunResidentDetailedBalances(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date, ByVal UseBookingID As Boolean, ByVal Data As List(Of ResidentDetailedBalancesData))
+    Public Sub RunResidentDetailedBalances(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date, ByVal UseBookingID As Boolean, ByVal Data As List(Of libLockdown.ResidentDetailedBalancesData))
         ShowTitled(Destination, New rptResidentDetailedBalance With {.Data = Data, .UseBookingID = UseBookingID}, "Resident Detailed Balances On " & EndDate.ToShortDateString, "Printed: " & Date.Today.ToLongDateString)
     End Sub
 
@@ -779,6 +788,316 @@ Partial Module modReports
     Public Sub RunUnpaidPayrollReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal JobAssignments As JobAssignmentsList, ByVal SubTitle As String, ByVal StartDate As Date, ByVal EndDate As Date)
         Dim Report As New rptUnpaidPayroll With {.StartDate = StartDate, .EndDate = EndDate, .JobAssignments = JobAssignments}
         ShowTitled(Destination, Report, "Unpaid Payroll", (SubTitle & vbCrLf & TransactionSubtitle(StartDate, EndDate)).Trim)
+    End Sub
+
+#End Region
+
+
+#Region "ISBA"
+
+    ''' <summary>The ISBA balancing of one bank account's accounts over the period; the report reads the accounts itself.</summary>
+    Public Sub RunISBABalancingReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date, ByVal BankAccountID As Integer)
+        ShowTitled(Destination, New rptISBABalancing With {.StartDate = StartDate, .SinceDate = EndDate, .BankAccountID = BankAccountID}, "ISBA Balancing", PeriodSubTitle(StartDate, EndDate, BankAccountID))
+    End Sub
+
+    Public Sub RunAllReceiptsReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date, ByVal BankAccountID As Integer)
+        RunTransactionList(Destination, TransactionList.DBFindEnum.AllMoneyReceipts, "All Money Receipts", StartDate, EndDate, BankAccountID, Nothing)
+    End Sub
+
+    ''' <summary>Every check and cash disbursement of the period.</summary>
+    Public Sub RunAllDisbursementsReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date, ByVal BankAccountID As Integer)
+        Dim Disbursements As TransactionList = FindTransactions(TransactionList.DBFindEnum.AllCashDisbursements, StartDate, EndDate, BankAccountID)
+        Disbursements.DBFind(False, TransactionList.DBFindEnum.AllChecks, 0, 0, StartDate, EndDate, -1, -1, BankAccountsFor(BankAccountID))
+        Dim Report As New rptCashDrawer
+        Report.Transactions = Disbursements
+        ShowTitled(Destination, Report, "All Disbursements", PeriodSubTitle(StartDate, EndDate, BankAccountID))
+    End Sub
+
+#End Region
+
+
+#Region "Users"
+
+    Public Sub RunUserList(ByVal Destination As modPrinting.ViewPrintEnum)
+        Dim Users As New UserList
+        Users.DBFind(UserList.DBFindEnum.AllUsers, 0)
+        ShowTitled(Destination, New rptUsers With {.Users = Users}, "Users", "Printed " & Date.Today.ToLongDateString)
+    End Sub
+
+    ''' <summary>The transactions of one kind that one user wrote in the period.</summary>
+    Private Function UserTransactions(ByVal Kind As TransactionList.DBFindEnum, ByVal User As User, ByVal StartDate As Date, ByVal EndDate As Date) As TransactionList
+        Dim Transactions As New TransactionList
+        Transactions.DBFind(True, Kind, 0, User.UserID, StartDate, EndDate, -1, -1, Nothing)
+        Return Transactions
+    End Function
+
+    Private Sub RunUserTransactions(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Kind As TransactionList.DBFindEnum, ByVal Title As String, ByVal User As User, ByVal StartDate As Date, ByVal EndDate As Date)
+        Dim Report As New rptUserTransactions
+        Report.Transactions = UserTransactions(Kind, User, StartDate, EndDate)
+        ShowTitled(Destination, Report, Title, User.UserName & vbCrLf & TransactionSubtitle(StartDate, EndDate))
+    End Sub
+
+    Public Sub RunUserAllTransactionsReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal User As User, ByVal StartDate As Date, ByVal EndDate As Date)
+        RunUserTransactions(Destination, TransactionList.DBFindEnum.AllTransactionsByUser, "User Transactions", User, StartDate, EndDate)
+    End Sub
+
+    Public Sub RunUserMoneyReceiptReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal User As User, ByVal StartDate As Date, ByVal EndDate As Date)
+        RunUserTransactions(Destination, TransactionList.DBFindEnum.MoneyReceiptsByUser, "User Money Receipts", User, StartDate, EndDate)
+    End Sub
+
+    Public Sub RunUserCheckPostingReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal User As User, ByVal StartDate As Date, ByVal EndDate As Date)
+        RunUserTransactions(Destination, TransactionList.DBFindEnum.ChecksVoidsByUser, "User Checks", User, StartDate, EndDate)
+    End Sub
+
+    Public Sub RunUserCashDisburseReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal User As User, ByVal StartDate As Date, ByVal EndDate As Date)
+        RunUserTransactions(Destination, TransactionList.DBFindEnum.CashDisbursementsByUser, "User Cash Disbursements", User, StartDate, EndDate)
+    End Sub
+
+    Public Sub RunUserBillingReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal User As User, ByVal StartDate As Date, ByVal EndDate As Date)
+        Dim Report As New rptUserBilling
+        Report.Transactions = UserTransactions(TransactionList.DBFindEnum.ActiveBillsByUser, User, StartDate, EndDate)
+        ShowTitled(Destination, Report, "User Billing", User.UserName & vbCrLf & TransactionSubtitle(StartDate, EndDate))
+    End Sub
+
+    ''' <summary>One user's sign-in attempts in the period.</summary>
+    Public Sub RunUserAuthenticationsReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal User As User, ByVal StartDate As Date, ByVal EndDate As Date)
+        Dim Attempts As New UserAuthList
+        Attempts.DBFindWithDate(True, UserAuthList.DBFindEnum.AllForUserByDate, StartDate, EndDate, User.UserID)
+        ShowTitled(Destination, New rptUserAuth With {.UserAuths = Attempts}, "User Sign-ins", User.UserName & vbCrLf & TransactionSubtitle(StartDate, EndDate))
+    End Sub
+
+#End Region
+
+
+#Region "ACHs and payroll"
+
+    ''' <summary>One transaction and (Children) the transactions under it.</summary>
+    Private Function TransactionParts(ByVal TransactionID As Long, ByVal Children As Boolean) As TransactionList
+        Dim Transactions As New TransactionList
+        Transactions.DBFind(True, If(Children, TransactionList.DBFindEnum.ChildTransactions, TransactionList.DBFindEnum.TransactionByID), TransactionID)
+        Return Transactions
+    End Function
+
+    Private Function OneTransaction(ByVal TransactionID As Long) As Transaction
+        Dim Transactions As TransactionList = TransactionParts(TransactionID, False)
+        Return If(Transactions.Count > 0, Transactions(0), Nothing)
+    End Function
+
+    Public Sub RunPartnerACHReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal ACHTransactionID As Long)
+        ShowTitled(Destination, New rptPartnerACHDetails With {.PartnerACHTransaction = OneTransaction(ACHTransactionID), .Transactions = TransactionParts(ACHTransactionID, True)}, "Partner ACH Details", "ACH " & ACHTransactionID)
+    End Sub
+
+    Public Sub RunPhoneACHReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal ACHTransactionID As Long)
+        ShowTitled(Destination, New rptPhoneACHDetails With {.PhoneACHTransaction = OneTransaction(ACHTransactionID), .Transactions = TransactionParts(ACHTransactionID, True)}, "Phone ACH Details", "ACH " & ACHTransactionID)
+    End Sub
+
+    Public Sub RunDirectDepositACHReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal ACHTransactionID As Long)
+        ShowTitled(Destination, New rptDirectDepositACHDetails With {.ACHTransaction = OneTransaction(ACHTransactionID), .Transactions = TransactionParts(ACHTransactionID, True)}, "Direct Deposit ACH Details", "ACH " & ACHTransactionID)
+    End Sub
+
+    Public Sub RunGiftCardACHReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal ACHTransactionID As Long)
+        ShowTitled(Destination, New rptGiftCardACH With {.GCTransactions = TransactionParts(ACHTransactionID, True)}, "Gift Card ACH Details", "ACH " & ACHTransactionID)
+    End Sub
+
+    Public Sub RunSettlementAchReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal ACHTransactionID As Long)
+        ShowTitled(Destination, New rptSettlementAch With {.Transactions = TransactionParts(ACHTransactionID, True)}, "Settlement ACH Details", "ACH " & ACHTransactionID)
+    End Sub
+
+    ''' <summary>One payroll posting and the pay lines under it.</summary>
+    Public Sub RunPayrollReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal PayrollTransactionID As Long)
+        Dim Payroll As New TransactionList
+        Payroll.DBFind(True, TransactionList.DBFindEnum.CurrentAndChildTransactions, PayrollTransactionID)
+        Dim Report As New rptPayroll
+        Report.Transactions = Payroll
+        ShowTitled(Destination, Report, "Payroll", "Payroll " & PayrollTransactionID)
+    End Sub
+
+    ''' <summary>A customer's residents counted for per diem on each day of the period; the report counts them itself.</summary>
+    Public Sub RunPerDiemDailyResidentReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Customer As FinancialEntity, ByVal StartDate As Date, ByVal EndDate As Date)
+        ShowTitled(Destination, New rptPerDiemDailyResidents With {.Customer = Customer, .StartDate = StartDate, .EndDate = EndDate}, "Per Diem Daily Residents", Customer.DisplayName & vbCrLf & TransactionSubtitle(StartDate, EndDate))
+    End Sub
+
+#End Region
+
+
+#Region "Visits"
+
+    ''' <summary>Shows the visits of one inmate, found by the inmate's GUID, in the period.</summary>
+    Public Sub RunInmateVisitsByInmateReport(ByVal Destination As ViewPrintEnum, ByVal Inmate As FinancialEntity, ByVal StartDate As Date, ByVal EndDate As Date, ByVal OnlyActive As Boolean)
+        Dim Service = GlobalSettings.GetVisitationLogService
+        Dim Credentials = WSTokenManager.GetServiceAnswerComponents(Of libLockdown.VisitationLogService.AnswerComponents)(GetCreds)
+        Dim Visits As VisitationLogService.RemoteVisits() = Service.GetInmateVisitsByInmateGUIDv2(GlobalSettings.UserOptions.VisitationLogToken(""), GlobalSettings.UserOptions.CreditCardSiteCode(""), Inmate.GUIDRef, StartDate, EndDate, OnlyActive, Credentials)
+        Dim EntityVisits As VisitationLogService.RemoteEntityVisit() = Service.GetInmateVisitsByInmateGUID(GlobalSettings.UserOptions.VisitationLogToken(""), GlobalSettings.UserOptions.CreditCardSiteCode(""), Inmate.GUIDRef, StartDate, EndDate, OnlyActive, Credentials)
+        If Visits Is Nothing Then
+            MsgBox("Error contacting the remote server. Check your Internet connection and try again. If the problem persists, contact technical support", MsgBoxStyle.Exclamation)
+        ElseIf Visits.Length = 0 Then
+            MsgBox("Could not find any visits that have been created for the selected date range.", MsgBoxStyle.OkOnly, "No Visits")
+        Else
+            Dim Users As New libLockdown.UserList
+            Users.DBFind(UserList.DBFindEnum.All, 0)
+            Dim Residents As New libLockdown.FinancialEntityList
+            Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Inmate.EntityID)
+            Dim Report As New rptAllInmateVisits With {.Visits = Visits, .Users = Users, .InmateVisits = EntityVisits, .Residents = Residents}
+            Report.Title = "Inmate Visits"
+            Report.SubTitle = Inmate.DisplayNameID & vbCrLf & "From " & StartDate & " to " & EndDate
+            ShowReport(Destination, Report, "", 1)
+        End If
+    End Sub
+
+#End Region
+
+#Region "Per diem"
+
+    ''' <summary>The per diem entries of a customer's residents in the period at the customer's rate, with each day (Details) and the federal IDs.</summary>
+    Public Sub RunPerDiemResidentReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Customer As FinancialEntity, ByVal PerDiemRate As Integer, ByVal StartDate As Date, ByVal EndDate As Date)
+        Dim Report As New rptPerDiemResidents With {.Customer = Customer, .PerDiemRate = PerDiemRate, .StartDate = StartDate, .EndDate = EndDate}
+        Report.PerDiemEntries = PerDiemEntries(Customer, StartDate, EndDate)
+        ShowTitled(Destination, Report, "Per Diem Residents", Customer.DisplayName & vbCrLf & TransactionSubtitle(StartDate, EndDate))
+    End Sub
+
+    Public Sub RunPerDiemResidentReportDetails(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Customer As FinancialEntity, ByVal PerDiemRate As Integer, ByVal StartDate As Date, ByVal EndDate As Date, ByVal IncludeFedID As Boolean)
+        Dim Report As New rptPerDiemResidentsDetails With {.Customer = Customer, .PerDiemRate = PerDiemRate, .StartDate = StartDate, .EndDate = EndDate, .bIncludeFedId = IncludeFedID}
+        Report.PerDiemEntries = PerDiemEntries(Customer, StartDate, EndDate)
+        ShowTitled(Destination, Report, "Per Diem Resident Details", Customer.DisplayName & vbCrLf & TransactionSubtitle(StartDate, EndDate))
+    End Sub
+
+    Private Function PerDiemEntries(ByVal Customer As FinancialEntity, ByVal StartDate As Date, ByVal EndDate As Date) As PerDiemList
+        Dim Entries As New PerDiemList
+        Entries.DBFind(True, PerDiemList.DBFindEnum.TRI_ByPerDiemEntityIDStartDateEndDate, Customer.EntityID, StartDate, EndDate, Nothing)
+        Return Entries
+    End Function
+
+#End Region
+
+
+#Region "Resident forms"
+
+    ''' <summary>The residents merged into this one, and the one it was merged into.</summary>
+    Public Sub RunResidentMergeHistoryReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Resident As FinancialEntity)
+        Dim Merged As New FinancialEntityList
+        Merged.DBFind(True, FinancialEntityList.DBFindEnum.MergeEntityID, Resident.EntityID)
+        Dim Report As New rptResidentMergeHistory With {.CurrentResident = Resident, .ShowIDColumn = True}
+        If Resident.MergeEntityID > 0 Then
+            Dim Into As New FinancialEntityList
+            Into.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Resident.MergeEntityID)
+            If Into.Count > 0 Then Report.ResidentMergedInto = Into(0)
+        End If
+        Report.MergeResidents = Merged
+        ShowTitled(Destination, Report, "Resident Merge History", Resident.DisplayNameID)
+    End Sub
+
+    ''' <summary>The form a resident signs to let a contact act on the account.</summary>
+    Public Sub RunAccountAuthorizationReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal ResidentID As Long, ByVal AuthorizedContact As Contact)
+        Dim Residents As New FinancialEntityList
+        Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, ResidentID)
+        If Residents.Count = 0 Then Exit Sub
+        Dim Report As New rptAuthorizeForm With {.Resident = Residents(0), .AuthorizedContact = AuthorizedContact}
+        Report.Title = "Account Authorization"
+        ShowReport(Destination, Report, "", 1)
+    End Sub
+
+#End Region
+
+
+#Region "One cash drawer"
+
+    Public Sub RunCashDrawerTransactionsByDrawerReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date, ByVal CashDrawerID As Integer)
+        Dim Transactions As New TransactionList
+        Transactions.DBFind(True, TransactionList.DBFindEnum.CashDrawerTransactionsByDrawer, CashDrawerID, 0, StartDate, EndDate, -1, -1, Nothing)
+        Dim Report As New rptCashDrawer
+        Report.Transactions = Transactions
+        ShowTitled(Destination, Report, "Cash Drawer Transactions", TransactionSubtitle(StartDate, EndDate))
+    End Sub
+
+    Public Sub RunPettyCashCountReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date, ByVal CashDrawerID As Integer)
+        Dim Counts As New TransactionList
+        Counts.DBFind(True, TransactionList.DBFindEnum.PettyCashCounts, CashDrawerID, 0, StartDate, EndDate, -1, -1, Nothing)
+        Dim Report As New rptMoneyCounts With {.ShowTotals = True}
+        Report.Transactions = Counts
+        ShowTitled(Destination, Report, "Petty Cash Counts", TransactionSubtitle(StartDate, EndDate))
+    End Sub
+
+    ''' <summary>The cash drawer transactions one bank deposit carried.</summary>
+    Public Sub RunCashDrawerTransForDepositReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal DepositTransactionID As Long)
+        Dim Transactions As New TransactionList
+        Transactions.DBFind(True, TransactionList.DBFindEnum.TransBankDeposit, DepositTransactionID)
+        Dim Report As New rptCashDrawer
+        Report.Transactions = Transactions
+        Report.MoneyRecepts = True
+        ShowTitled(Destination, Report, "Deposit Cash Drawer Transactions", "Deposit " & DepositTransactionID)
+    End Sub
+
+#End Region
+
+
+#Region "Property inventory"
+
+    ''' <summary>Each item of a resident's property on its own line, with its item number.</summary>
+    Public Sub RunIndividualPropertyReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Resident As FinancialEntity, Optional ByVal Group As PropertyGroup = Nothing, Optional ByVal StartDate As Date = Nothing, Optional ByVal EndDate As Date = Nothing, Optional ByVal InventoryEntityID As Integer = 0)
+        RunPropertyList(Destination, ResidentPropertyList.DBFindEnum.ByEntityID, "Individual Property", Resident, Group, StartDate, EndDate, InventoryEntityID)
+    End Sub
+
+    Public Sub RunPropertyReportByInmate(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Resident As FinancialEntity, ByVal Group As PropertyGroup, ByVal StartDate As Date, ByVal EndDate As Date, ByVal ShowValue As Boolean, ByVal ActiveOnly As Boolean, ByVal InventoryEntityID As Integer)
+        RunPropertyList(Destination, If(ActiveOnly, ResidentPropertyList.DBFindEnum.ByEntityIDActive, ResidentPropertyList.DBFindEnum.ByEntityID), "Property By Resident", Resident, Group, StartDate, EndDate, InventoryEntityID)
+    End Sub
+
+    ''' <summary>Where each item of a resident's (or a group's) property is kept.</summary>
+    Public Sub RunPropertyLocationReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Resident As FinancialEntity, Optional ByVal Group As PropertyGroup = Nothing, Optional ByVal StartDate As Date = Nothing, Optional ByVal EndDate As Date = Nothing, Optional ByVal InventoryEntityID As Integer = 0)
+        Dim Items As New ResidentPropertyList
+        If Resident Is Nothing AndAlso Group IsNot Nothing Then
+            Items.DBFindByDatePosted(True, ResidentPropertyList.DBFindEnum.ByGroupID, Group.PropertyGroupID, Nothing, StartDate, EndDate, InventoryEntityID)
+        Else
+            Items.DBFindByDatePosted(True, ResidentPropertyList.DBFindEnum.ByEntityID, Resident.EntityID, Nothing, StartDate, EndDate, InventoryEntityID)
+        End If
+        ShowReport(Destination, New rptPropertyLocations With {.Resident = Resident, .ResidentPropertyList = Items}, "", 1)
+    End Sub
+
+    ''' <summary>Where each item held now is kept, for a resident or a group.</summary>
+    Public Sub RunActivePropertyLocationsReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Resident As FinancialEntity, ByVal Group As PropertyGroup, ByVal InventoryEntityID As Integer)
+        Dim Items As New ResidentPropertyList
+        If Resident Is Nothing AndAlso Group IsNot Nothing Then
+            Items.DBFind(True, ResidentPropertyList.DBFindEnum.ByGroupIDAssigned, Group.PropertyGroupID, Nothing, InventoryEntityID)
+        Else
+            Items.DBFind(True, ResidentPropertyList.DBFindEnum.ByEntityIDActive, Resident.EntityID, Nothing, InventoryEntityID)
+        End If
+        ShowReport(Destination, New rptPropertyLocations With {.Resident = Resident, .ResidentPropertyList = Items}, "", 1)
+    End Sub
+
+    ''' <summary>An inventory list of property items of one kind, with no period.</summary>
+    Private Sub RunPropertyInventory(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Kind As ResidentPropertyList.DBFindEnum, ByVal Value As Object, ByVal Title As String, ByVal InventoryEntityID As Integer, Optional ByVal ShowResidentInfo As Boolean = False)
+        Dim Items As New ResidentPropertyList
+        Items.DBFind(True, Kind, Value, Nothing, InventoryEntityID)
+        Dim Report As New rptResidentProperty With {.ShowItemNumber = True, .ShowLocation = True, .ShowValue = True, .ShowResidentInfo = ShowResidentInfo}
+        Report.ResidentPropertyList = Items
+        Report.Title = Title
+        Report.Subtitle = "Printed " & Date.Now.ToString("g")
+        ShowReport(Destination, Report, "", 1)
+    End Sub
+
+    Public Sub RunActivePropertyReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Resident As FinancialEntity, ByVal Group As PropertyGroup, ByVal InventoryEntityID As Integer)
+        If Resident Is Nothing AndAlso Group IsNot Nothing Then
+            RunPropertyInventory(Destination, ResidentPropertyList.DBFindEnum.ByGroupIDAssigned, Group.PropertyGroupID, "Active Property", InventoryEntityID, True)
+        ElseIf Resident Is Nothing Then
+            RunPropertyInventory(Destination, ResidentPropertyList.DBFindEnum.AllActiveAssigned, 0, "Active Property", InventoryEntityID, True)
+        Else
+            RunPropertyInventory(Destination, ResidentPropertyList.DBFindEnum.ByEntityIDActive, Resident.EntityID, "Active Property", InventoryEntityID, True)
+        End If
+    End Sub
+
+    Public Sub RunUnassignedPropertyReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Group As PropertyGroup, ByVal IncludeInactive As Boolean, ByVal InventoryEntityID As Integer)
+        If Group Is Nothing Then
+            RunPropertyInventory(Destination, If(IncludeInactive, ResidentPropertyList.DBFindEnum.AllUnassignedIncludeInactive, ResidentPropertyList.DBFindEnum.AllUnassigned), 0, "Unassigned Property", InventoryEntityID)
+        Else
+            RunPropertyInventory(Destination, If(IncludeInactive, ResidentPropertyList.DBFindEnum.ByGroupIDUnassignedIncludeInactive, ResidentPropertyList.DBFindEnum.ByGroupIDUnassigned), Group.PropertyGroupID, "Unassigned Property", InventoryEntityID)
+        End If
+    End Sub
+
+    Public Sub RunPropertyAssignedInventoryReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal InventoryEntityID As Integer)
+        RunPropertyInventory(Destination, ResidentPropertyList.DBFindEnum.AllActiveAssigned, 0, "Assigned Property Inventory", InventoryEntityID, True)
+    End Sub
+
+    Public Sub RunPropertyAvailableInventoryReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal InventoryEntityID As Integer)
+        RunPropertyInventory(Destination, ResidentPropertyList.DBFindEnum.AllActiveUnassigned, 0, "Available Property Inventory", InventoryEntityID)
     End Sub
 
 #End Region

@@ -227,15 +227,15 @@ Partial Public Class ucCheckRegister
             Case DisplayRegTypeEnum.Checks
                 ' The OR pair is in parentheses so it stays grouped when Filter joins it to other
                 ' conditions with AND.
-                TypeFilterString = "(TransactionType = " & TransactionType.Check & " OR TransactionType = " & TransactionType.BankTransfer & ")"
+                TypeFilterString = "(TransactionType = " & Transaction.TransactionType.Check & " OR TransactionType = " & Transaction.TransactionType.BankTransfer & ")"
             Case DisplayRegTypeEnum.Deposits
-                TypeFilterString = "(TransactionType = " & TransactionType.Deposit & " OR TransactionType = " & TransactionType.CashDrawerDeposit & ")"
+                TypeFilterString = "(TransactionType = " & Transaction.TransactionType.Deposit & " OR TransactionType = " & Transaction.TransactionType.CashDrawerDeposit & ")"
             Case DisplayRegTypeEnum.Reconciles
                 TypeFilterString = ""
             Case DisplayRegTypeEnum.ACHs
-                TypeFilterString = "TransactionType = " & TransactionType.ACH
+                TypeFilterString = "TransactionType = " & Transaction.TransactionType.ACH
             Case DisplayRegTypeEnum.Unprinted_Checks
-                TypeFilterString = "(TransactionType = " & TransactionType.Check & ")"
+                TypeFilterString = "(TransactionType = " & Transaction.TransactionType.Check & ")"
             Case Else
                 TypeFilterString = "UNKNOWN"
         End Select
@@ -243,8 +243,8 @@ Partial Public Class ucCheckRegister
 
     Private Sub SecurityDisplay()
         cmdReconcile.Visible = Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.VOID_IN_CHECK_REGISTER)
-        cmdRenumber.Visible = Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.RENUMBER_CHECKS)
-        cmdVoid.Visible = Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.RENUMBER_CHECKS)
+        cmdRenumber.Visible = Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ChangeCheckNumber)
+        cmdVoid.Visible = Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ChangeCheckNumber)
         ' The ACH view is removed only when none of these ACH-related options are turned on. Once
         ' removed, it stays out of the menu.
         If Globals.GlobalSettings.UserOptions.ImportACHDeposits = False And Globals.GlobalSettings.UserOptions.DebitCardsEnabled = False And _
@@ -337,7 +337,7 @@ Partial Public Class ucCheckRegister
         If cmbBankAccount.Items.Count > 1 Then
             If cmbBankAccount.SelectedIndex >= 0 Then BankAccountID = cmbBankAccount.SelectedItem.DataValue
         End If
-        Dim BankAccount As BankAccount = Globals.GlobalSettings.BankAccounts.Find(BankAccountList.FindEnum.PrimaryKey, BankAccountID)
+        Dim BankAccount As BankAccount = Globals.GlobalSettings.BankAccounts.Find(BankAccountList.FindEnum.ByID, BankAccountID)
         BankAccount.LoadAccounts()
         lblRegisterBalance.Text = MoneyFormat(BankAccount.PrimaryAccount.Balance)
     End Sub
@@ -415,9 +415,9 @@ Partial Public Class ucCheckRegister
         If cmbBankAccount.Items.Count > 1 Then
             Dim BankAccountID As Integer = Globals.GlobalSettings.CashDrawer.BankAccountID
             If cmbBankAccount.SelectedIndex >= 0 Then BankAccountID = cmbBankAccount.SelectedItem.DataValue
-            UnPrintedChecks.DBFindV2(True, TransactionList.DBFindEnum.UnClearedChecks, BankAccountID, False, Nothing, Nothing)
+            UnPrintedChecks.DBFindV2(True, TransactionList.DBFindEnum.UnclearedChecksNoVoids, BankAccountID, False, Nothing, Nothing)
         Else
-            UnPrintedChecks.DBFindV2(True, TransactionList.DBFindEnum.UnClearedChecks, Nothing, False, Nothing, Nothing)
+            UnPrintedChecks.DBFindV2(True, TransactionList.DBFindEnum.UnclearedChecksNoVoids, Nothing, False, Nothing, Nothing)
         End If
         If LoadTransHashes = True Then 'True = Reconcile Mode is starting
             _CheckHashes = UnPrintedChecks.BuildReconcileClearedTransHash
@@ -445,9 +445,9 @@ Partial Public Class ucCheckRegister
         If cmbBankAccount.Items.Count > 1 Then
             Dim BankAccountID As Integer = Globals.GlobalSettings.CashDrawer.BankAccountID
             If cmbBankAccount.SelectedIndex >= 0 Then BankAccountID = cmbBankAccount.SelectedItem.DataValue
-            Deposits.DBFind(True, TransactionList.DBFindEnum.DepositsByBankAccountID, BankAccountID)
+            Deposits.DBFind(True, TransactionList.DBFindEnum.AllDepositsByBankAccountID, BankAccountID)
         Else
-            Deposits.DBFind(True, TransactionList.DBFindEnum.Deposits, "0")
+            Deposits.DBFind(True, TransactionList.DBFindEnum.AllDeposits, "0")
         End If
         If LoadTransHashes = True Then 'True = Reconcile Mode is starting
             _DepositHashes = Deposits.BuildReconcileClearedTransHash
@@ -463,9 +463,9 @@ Partial Public Class ucCheckRegister
         If cmbBankAccount.Items.Count > 1 Then
             Dim BankAccountID As Integer = Globals.GlobalSettings.CashDrawer.BankAccountID
             If cmbBankAccount.SelectedIndex >= 0 Then BankAccountID = cmbBankAccount.SelectedItem.DataValue
-            Reconciles.DBFind(ReconcileList.DBFindEnum.DBFind_ClearedReconcile, 0, BankAccountID)
+            Reconciles.DBFind(ReconcileList.DBFindEnum.AllByBankAccountID, 0, BankAccountID)
         Else
-            Reconciles.DBFind(ReconcileList.DBFindEnum.ClearedReconciles2, 0, 0)
+            Reconciles.DBFind(ReconcileList.DBFindEnum.All, 0, 0)
         End If
         Cursor.Current = Cursors.Default
     End Sub

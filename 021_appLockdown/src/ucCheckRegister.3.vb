@@ -273,7 +273,7 @@ Partial Public Class ucCheckRegister
         Checks.GetFilterSettings(strOldFilter, strOldSortOrder)
         ' Debit card transactions count with paper checks. Only non-voided items that are cleared
         ' on this statement are totalled.
-        strFilter = "(TransactionType = " & Transaction.TransactionTypes.PaperCheck & " OR TransactionType = " & Transaction.TransactionTypes.DebitCardTransaction & ")" & _
+        strFilter = "(TransactionType = " & Transaction.TransactionType.Check & " OR TransactionType = " & Transaction.TransactionType.DebitCardTransaction & ")" & _
                     " And IsVoided = 0 And IsCleared = 1 And ReconcileID = " & _Reconcile.ReconcileID
         ' CurrentRows includes added and modified rows, so items cleared in the grid but not yet
         ' saved still count toward the totals.
@@ -283,7 +283,7 @@ Partial Public Class ucCheckRegister
 
         'Get ACHs
         _ACHs.GetFilterSettings(strOldFilter, strOldSortOrder)
-        strFilter = "TransactionType = " & Transaction.TransactionTypes.ACH & " AND " & _
+        strFilter = "TransactionType = " & Transaction.TransactionType.ACH & " AND " & _
                                 "IsVoided = 0 and IsCleared = 1 AND ReconcileID = " & _Reconcile.ReconcileID
         _ACHs.ActivateFilter(strFilter, "", DataViewRowState.CurrentRows)
         ' ACH totals are added to the check total, so lblChecks shows checks and ACHs as one
@@ -293,7 +293,7 @@ Partial Public Class ucCheckRegister
 
         'This gets all the cleared deposits
         Deposits.GetFilterSettings(strOldFilter, strOldSortOrder)
-        strFilter = "(TransactionType = " & Transaction.TransactionTypes.Deposit & " OR TransactionType = " & Transaction.TransactionTypes.EFT & ") AND " & _
+        strFilter = "(TransactionType = " & Transaction.TransactionType.Deposit & " OR TransactionType = " & Transaction.TransactionType.EFT & ") AND " & _
                     "IsVoided = 0 AND IsCleared = 1 AND ReconcileID = " & _Reconcile.ReconcileID
         Deposits.ActivateFilter(strFilter, "", DataViewRowState.CurrentRows)
         lngTotalClrDeposits = Deposits.TotalClrAmount(0)
@@ -406,7 +406,7 @@ Partial Public Class ucCheckRegister
                         Else
                             'Check to see on which statement it is cleared
                             Dim tblReconcileList As New ReconcileList
-                            tblReconcileList.DBFind(ReconcileList.DBFindEnum.FindPrimary, gridACHs.Selected.Rows(0).Cells("ReconcileID").Value, 0)
+                            tblReconcileList.DBFind(ReconcileList.DBFindEnum.ByID, gridACHs.Selected.Rows(0).Cells("ReconcileID").Value, 0)
                             If tblReconcileList.Count > 0 Then
                                 MsgBox("This item has been reconciled on the " & tblReconcileList.Item(0).StatementDate.ToShortDateString & " statement and must be unreconciled on that statement first.", MsgBoxStyle.Exclamation, "Wrong Statement")
                             Else
@@ -456,7 +456,7 @@ Partial Public Class ucCheckRegister
                             Dim tblReconcileList As New ReconcileList
                             ' The lookup is only used for the message text. If no statement is
                             ' found, a generic message is shown instead of a date.
-                            tblReconcileList.DBFind(ReconcileList.DBFindEnum.FindPrimary, gridChecks2.Selected.Rows(0).Cells("ReconcileID").Value, 0)
+                            tblReconcileList.DBFind(ReconcileList.DBFindEnum.ByID, gridChecks2.Selected.Rows(0).Cells("ReconcileID").Value, 0)
                             If tblReconcileList.Count > 0 Then
                                 MsgBox("This item has been reconciled on the " & tblReconcileList.Item(0).StatementDate.ToShortDateString & " statement and must be unreconciled on that statement first.", MsgBoxStyle.Exclamation, "Wrong Statement")
                             Else
@@ -510,7 +510,7 @@ Partial Public Class ucCheckRegister
                         Else
                             'Check to see on which statement it is cleared
                             Dim tblReconcileList As New ReconcileList
-                            tblReconcileList.DBFind(ReconcileList.DBFindEnum.FindPrimary, gridDeposits.Selected.Rows(0).Cells("ReconcileID").Value, 0)
+                            tblReconcileList.DBFind(ReconcileList.DBFindEnum.ByID, gridDeposits.Selected.Rows(0).Cells("ReconcileID").Value, 0)
                             If tblReconcileList.Count > 0 Then
                                 MsgBox("This item has been reconciled on the " & tblReconcileList.Item(0).StatementDate.ToShortDateString & " statement and must be unreconciled on that statement first.", MsgBoxStyle.Exclamation, "Wrong Statement")
                             Else

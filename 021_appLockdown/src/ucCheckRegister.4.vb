@@ -89,7 +89,7 @@ Partial Public Class ucCheckRegister
                 MsgBox("Please select a check first.")
             Else
                 Dim viewCheck As New TransactionList
-                viewCheck.DBFind(True, TransactionList.DBFindEnum.dbfFindLongID, Me.gridChecks2.Selected.Rows(0).Cells("TransactionID").Value)
+                viewCheck.DBFind(True, TransactionList.DBFindEnum.TransactionByID, Me.gridChecks2.Selected.Rows(0).Cells("TransactionID").Value)
                 ' Retail checks print as a receipt. Check-writing checks go through PrintCheck,
                 ' and any other type is refused.
                 If viewCheck(0).Type = Transaction.TransactionType.ttRetailCheck Then
@@ -116,13 +116,13 @@ Partial Public Class ucCheckRegister
         ElseIf _DisplayType = DisplayRegTypeEnum.ACHs Then
             If Me.gridACHs.Selected.Rows.Count > 0 Then
                 Select Case Me.gridACHs.Selected.Rows(0).Cells("AddType").Value
-                    Case Transaction.ACHTypes.achSettlement
+                    Case Transaction.ACHTypes.SettlementACH
                         RunSettlementAchReport(ViewPrintEnum.View, CInt(Me.gridACHs.Selected.Rows(0).Cells("TransactionID").Value))
-                    Case Transaction.ACHTypes.achInternetTCD
+                    Case Transaction.ACHTypes.EmailACH
                         RunEmailAchReport(ViewPrintEnum.View, CInt(Me.gridACHs.Selected.Rows(0).Cells("TransactionID").Value))
-                    Case Transaction.ACHTypes.achStandardTCD
+                    Case Transaction.ACHTypes.PhoneACH
                         RunPhoneACHReport(Destination, CInt(Me.gridACHs.Selected.Rows(0).Cells("TransactionID").Value))
-                    Case Transaction.ACHTypes.achOECTCD
+                    Case Transaction.ACHTypes.Partner
                         RunPartnerACHReport(Destination, CInt(Me.gridACHs.Selected.Rows(0).Cells("TransactionID").Value))
                     Case Else
                         ' Only top-level items get a report. A row with a parent transaction
@@ -141,7 +141,7 @@ Partial Public Class ucCheckRegister
             Else
 
                 Select Case CType(CInt(Me.gridDeposits.Selected.Rows(0).Cells("Type").Value), Transaction.TransactionType)
-                    Case Transaction.TransactionType.ttDepositTicket
+                    Case Transaction.TransactionType.Deposit
                         ' In view mode all three deposit reports open without asking. When
                         ' printing, each one is confirmed separately.
                         If Destination = ViewPrintEnum.Print Then
@@ -171,7 +171,7 @@ Partial Public Class ucCheckRegister
                             Dim tran As Transaction = Deposits.Find(CLng(Me.gridDeposits.Selected.Rows(0).Cells("TransactionID").Value))
                             If tran IsNot Nothing Then Call modReports.RunCashDrawerTransForDepositReport(Destination, CLng(Me.gridDeposits.Selected.Rows(0).Cells("TransactionID").Value))
                         End If
-                    Case Transaction.TransactionType.ttACHReceipt
+                    Case Transaction.TransactionType.ACHDeposit
                         ' ACH receipt subtypes not listed here produce no report.
                         Select Case CType(CInt(Me.gridDeposits.Selected.Rows(0).Cells("AddType").Value), Transaction.ACHReceiptTypes)
                             Case Transaction.ACHReceiptTypes.achrGiftCard
@@ -216,7 +216,7 @@ Partial Public Class ucCheckRegister
                     Dim tmpTrans As New TransactionList
                     ' Each check prints in a separate call, in sorted order. A failure partway
                     ' leaves the earlier checks printed.
-                    tmpTrans.DBFind(True, TransactionList.DBFindEnum.dbfFindLongID, checktransaction.Transaction)
+                    tmpTrans.DBFind(True, TransactionList.DBFindEnum.TransactionByID, checktransaction.Transaction)
                     PrintCheck(Destination, CLng(checktransaction.Transaction), False, True, True)
                 Next
             End If
@@ -259,7 +259,7 @@ Partial Public Class ucCheckRegister
                     Dim tmpReconcileList As New ReconcileList
                     ' If the reconcile is not found, the generic message is shown instead of the
                     ' statement date.
-                    tmpReconcileList.DBFind(ReconcileList.DBFindEnum.dbfReconcileIDOnly, Me.gridChecks2.Selected.Rows(0).Cells("ReconcileID").Value, 0)
+                    tmpReconcileList.DBFind(ReconcileList.DBFindEnum.ByID, Me.gridChecks2.Selected.Rows(0).Cells("ReconcileID").Value, 0)
                     If tmpReconcileList.Count > 0 Then
                         MsgBox("This item has been reconciled on the " & tmpReconcileList(0).StatementDate.ToShortDateString & _
                                " statement and must be unreconciled on that statement first.", MsgBoxStyle.Exclamation, "Wrong Statement")
@@ -282,7 +282,7 @@ Partial Public Class ucCheckRegister
         If MsgBox("Are you sure you want to void this transaction?", MsgBoxStyle.YesNo, "Confirm Void") = MsgBoxResult.Yes Then
 
             Dim tmpTransList As New TransactionList
-            tmpTransList.DBFind(True, TransactionList.DBFindEnum.dbfFindLongID, lngTransactionID)
+            tmpTransList.DBFind(True, TransactionList.DBFindEnum.TransactionByID, lngTransactionID)
             Dim tmpTrans As Transaction = tmpTransList(0)
 
             ' The receipt below is printed for the ID that Void returns, which replaces the
@@ -385,7 +385,7 @@ Partial Public Class ucCheckRegister
             If tmpGrid.Selected.Rows(0).Cells("IsVoided").Value = True Then
                 ' Check card rows are remittance checks. They are rewritten from another screen
                 ' and never reissued here.
-                If tmpGrid.Selected.Rows(0).Cells("AddType").Value <> Transaction.CheckTypes.cktCheckCard Then
+                If tmpGrid.Selected.Rows(0).Cells("AddType").Value <> Transaction.CheckTypes.RemittanceCheck Then
                     If tmpGrid.Selected.Rows(0).Cells("IsCleared").Value = False Then
                         lngTransactionID = CLng(tmpGrid.Selected.Rows(0).Cells("TransactionID").Value)
                     Else
@@ -408,7 +408,7 @@ Partial Public Class ucCheckRegister
             Dim tranList As New TransactionList
             Dim tmpTransList As New TransactionList
             Dim tran As Transaction
-            tranList.DBFind(True, TransactionList.DBFindEnum.dbfFindLongID, lngTransactionID)
+            tranList.DBFind(True, TransactionList.DBFindEnum.TransactionByID, lngTransactionID)
             tran = tranList(0)
             ' Reissue acts on the newest transaction in the reissue chain, not on the selected
             ' row. If that one is not voided, a live reissue already exists and a second one is
@@ -423,9 +423,9 @@ Partial Public Class ucCheckRegister
             ' voided, the check stays voided.
             If tran.ParentTransactionID > 0 Then 'has to be group release ticket parent
                 Dim grouprelease As New TransactionList
-                grouprelease.DBFind(True, TransactionList.DBFindEnum.dbfFindLongID, tran.ParentTransactionID)
+                grouprelease.DBFind(True, TransactionList.DBFindEnum.TransactionByID, tran.ParentTransactionID)
                 If grouprelease.Count > 0 Then
-                    If grouprelease(0).Type = Transaction.TransactionType.ttExpenseVoucher AndAlso grouprelease(0).IsVoided = True Then
+                    If grouprelease(0).Type = Transaction.TransactionType.ReleaseGroup AndAlso grouprelease(0).IsVoided = True Then
                         MsgBox("Checks written for a voided group release cannot be reissued.", MsgBoxStyle.Exclamation)
                         Exit Sub
                     End If

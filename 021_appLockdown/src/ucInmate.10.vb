@@ -430,7 +430,7 @@ Partial Public Class ucInmate
     End Sub
 
 
-    Private Sub LoadProperty(ByVal SelectedGUIDReference As String)
+    Private Sub LoadProperty(Optional ByVal SelectedGUIDReference As String = "")
         Dim res As New ResidentPropertyList
         If lblView.Text = ViewActivePropertyMenu Then
             res.DBFind(True, ResidentPropertyList.DBFindEnum.Active, _Inmate.EntityID, 0, 0)

@@ -161,6 +161,15 @@ Partial Public Class ucInmate
         UcAccountFind1.ActivateSearchOptionMenu()
     End Sub
 
+    Private Sub btnReturnProperty_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnReturnProperty.Click
+        ReturnProperty()
+    End Sub
+
+    ''' <summary>The debt letter covers all dates or only the report period (read as "By Period").</summary>
+    Private Sub lblDebtLetterPeriod_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDebtLetterPeriod.Click
+        lblDebtLetterPeriod.Text = If(lblDebtLetterPeriod.Text = "By Period", "All Dates", "By Period")
+    End Sub
+
     ''' <summary>Assigns facility property to the resident; the property list is redrawn after.</summary>
     Private Sub btnAssignProperty_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAssignProperty.Click
         If _Inmate Is Nothing OrElse _Inmate.EntityID < 1 Then Exit Sub

@@ -216,6 +216,7 @@ Partial Public Class ucResBalancePrinting
             If chkResidentAvgBalanceStatement.Checked Then RunAverageResidentBalancesReport(Destination, GetResidents(""), Nothing, CDate(dtAvgBalanceStart.Value).Date, MaxDayDate(dtAvgBalanceEnd.Value), chkAvgBalanceDates.Checked, optSort.CheckedIndex)
             If chkRestrictionAssigns.Checked AndAlso cmbManualRestrictions.SelectedItem IsNot Nothing Then RunRestrictionAssignmentReport(Destination, cmbManualRestrictions.Value)
             If chkDuplicateReport.Checked Then RunDuplicateResidentsReport(Destination)
+            If chkResidentReleases.Checked Then RunReleasesReport(Destination, CDate(dtReleaseStart.Value).Date, MaxDayDate(dtReleaseEnd.Value))
         Catch ex As Exception
             MsgBoxLog("Error running resident reports", ErrorMsgType.PopupError, "", ex.Message, ex)
         Finally
@@ -257,6 +258,27 @@ Partial Public Class ucResBalancePrinting
         Report.Residents = GetResidents(SubTitle)
         Report.Title = Title
         Report.SubTitle = SubTitle
+        ShowReport(Destination, Report, "", 1)
+    End Sub
+
+    ''' <summary>The releases in the period, each with the transactions under it.</summary>
+    Private Sub RunReleasesReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date)
+        Dim Releases As New TransactionList
+        Releases.DBFind(True, TransactionList.DBFindEnum.ResidentReleases, StartDate, EndDate, Nothing)
+        Dim Children As New TransactionList
+        For Each Release As Transaction In Releases
+            Children.DBFind(False, TransactionList.DBFindEnum.ChildTransactions, Release.TransactionID)
+        Next
+        Dim Accounts As New AccountList
+        Accounts.DBFind(True, AccountList.DBFindEnum.FindByAccountType, AccountList.AccountType.Liability)
+        Dim SubTitle As String = PrintedSubTitle()
+        Dim Report As New rptReleasesBetweenDates With {.DateStart = StartDate, .DateEnd = EndDate}
+        Report.Residents = GetResidents(SubTitle)
+        Report.Accounts = Accounts
+        Report.ReleaseTransactionsChildren = Children
+        Report.ReleaseTransactions = Releases
+        Report.Title = "Resident Releases"
+        Report.SubTitle = StartDate.ToShortDateString & " to " & EndDate.ToShortDateString & vbCrLf & SubTitle
         ShowReport(Destination, Report, "", 1)
     End Sub
 
