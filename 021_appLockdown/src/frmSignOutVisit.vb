@@ -49,7 +49,7 @@ Partial Public Class frmSignOutVisit
                 Dim strSignOutTime As Date = MaxMinuteDate(CDate(CDate(dtEndDate.Value).ToShortDateString & " " & tmEnd.Text.Trim))
 
 
-                If libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(UserAccessFlag.EditSignInTime) Then
+                If libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(UserAccessFlag.OverrideVisitSignInTime) Then
                     ' Compares against the visit freshly read from the server, not the Visit
                     ' property, so only a time that really differs is sent.
                     If visitData.DateTimeVisited <> strSignInTime Then
@@ -64,7 +64,7 @@ Partial Public Class frmSignOutVisit
                 End If
 
 
-                If libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(UserAccessFlag.EditSignOutTime) Then
+                If libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(UserAccessFlag.EnterVisitSignOutTime) Then
                     ' Runs even if the sign-in override failed, so one time can be saved while the
                     ' other is rejected; both failure messages are joined.
                     If visitData.SignOutTime <> strSignOutTime Then
@@ -129,13 +129,13 @@ Partial Public Class frmSignOutVisit
         tmEnd.Text = VisitEndTime
 
         ' These rights match the checks in cmdSave_Click, so read-only fields are never sent.
-        If CurrentUser.IsAllowed(UserAccessFlag.EditSignInTime) = False Then
+        If CurrentUser.IsAllowed(UserAccessFlag.OverrideVisitSignInTime) = False Then
             SignInTimeReadOnly = True
             tmStart.ReadOnly = True
             dtStartDate.ReadOnly = True
         End If
 
-        If CurrentUser.IsAllowed(UserAccessFlag.EditSignOutTime) = False Then
+        If CurrentUser.IsAllowed(UserAccessFlag.EnterVisitSignOutTime) = False Then
             SignOutTimeReadOnly = True
             tmEnd.ReadOnly = True
             dtEndDate.ReadOnly = True
