@@ -30,6 +30,7 @@ Public Class DisplayStack
         Deposit
         ElectronicMonitoringReports
         FixTransaction
+        FixVisits
         FundPrinting
         FundSweep
         GroupPay
@@ -302,6 +303,7 @@ Public Class DisplayStack
             Case DisplayScreenEnum.Deposit : Return New ucDeposit
             Case DisplayScreenEnum.ElectronicMonitoringReports : Return New ucElectronicMonitoringReports
             Case DisplayScreenEnum.FixTransaction : Return New ucFixTransaction
+            Case DisplayScreenEnum.FixVisits : Return New ucFixVisits
             Case DisplayScreenEnum.FundPrinting : Return New ucFundPrinting
             Case DisplayScreenEnum.FundSweep : Return New ucFundSweep
             Case DisplayScreenEnum.GroupPay : Return New ucGroupPay

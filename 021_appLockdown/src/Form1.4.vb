@@ -24,28 +24,28 @@ Partial Public Class Form1
             _ucVoidTransaction.DisplayACHs = False
             _ucVoidTransaction.DisplayPeriod = ucVoidTransaction.DisplayPeriodEnum.Today
             Select Case Type
-                Case Transaction.TransactionType.MoneyReceipt
+                Case Transaction.TransactionType.Add
                     _ucVoidTransaction.DisplayMoneyReceipts = True
-                Case Transaction.TransactionType.BillPostOp
+                Case Transaction.TransactionType.Bill
                     _ucVoidTransaction.DisplayBills = True
                 Case Transaction.TransactionType.Check
                     _ucVoidTransaction.DisplayChecks = True
                 Case Transaction.TransactionType.CashDisbursement
                     _ucVoidTransaction.DisplayCashDisbursements = True
-                Case Transaction.TransactionType.Release
+                Case Transaction.TransactionType.ResidentRelease
                     _ucVoidTransaction.DisplayReleases = True
             End Select
             If Type2 <> Transaction.TransactionType.None Then
                 Select Case Type2
-                    Case Transaction.TransactionType.MoneyReceipt
+                    Case Transaction.TransactionType.Add
                         _ucVoidTransaction.DisplayMoneyReceipts = True
-                    Case Transaction.TransactionType.BillPostOp
+                    Case Transaction.TransactionType.Bill
                         _ucVoidTransaction.DisplayBills = True
                     Case Transaction.TransactionType.Check
                         _ucVoidTransaction.DisplayChecks = True
                     Case Transaction.TransactionType.CashDisbursement
                         _ucVoidTransaction.DisplayCashDisbursements = True
-                    Case Transaction.TransactionType.Release
+                    Case Transaction.TransactionType.ResidentRelease
                         _ucVoidTransaction.DisplayReleases = True
                 End Select
             End If
@@ -139,7 +139,7 @@ Partial Public Class Form1
         Try
             Globals.GlobalSettings.UserAuthEnd()
         Catch ex As Exception
-            EventLogEntry(Me.GetType, "Error updating the logout time for the user.", EventLogType.ErrorEvent, ex)
+            EventLogEntry(Me.GetType, "Error updating the logout time for the user.", EventLogType.Error, ex)
         End Try
 
         If Globals.GlobalSettings.UserOptions.DBBackupOnExit() Then
@@ -174,14 +174,14 @@ Partial Public Class Form1
             DisplayStack.ShowScreen(DisplayStack.DisplayScreenEnum.ResidentEdit, True)
         ElseIf e.KeyCode = Keys.F5 Then
         ElseIf e.KeyCode = Keys.F12 Then 'show the user options dialog
-            If Globals.GlobalSettings.CurrentUser.IsAllowed(UserAccessFlag.Administrator) Then _
+            If Globals.GlobalSettings.CurrentUser.IsAllowed(UserAccessFlag.IsAdmin) Then _
                 ShowUserOptionsForm(IOptionsForm.UserOptionsTypeEnum.UserOptions)
         ElseIf e.KeyCode = Keys.F4 Then 'run the daily maintenance routine
             Dim DM As New DailyMaintence
             DM.Start(False)
 
         ElseIf e.KeyCode = Keys.F11 Then 'show the admin options dialog
-            If Globals.GlobalSettings.CurrentUser.IsAllowed(UserAccessFlag.Administrator) Then _
+            If Globals.GlobalSettings.CurrentUser.IsAllowed(UserAccessFlag.IsAdmin) Then _
                 ShowUserOptionsForm(IOptionsForm.UserOptionsTypeEnum.AdminOptions)
         End If
 

@@ -275,7 +275,7 @@ Partial Public Class Form1
                         ' leaves the record marked as started.
                         reData.PrintingStatus = ResidentEvent.PrintingStatusEnum.PrintingProcessStart
                         reData.DBUpdate(Nothing)
-                        findList.DBFind(True, FinancialEntityList.DBFindEnum.FindByEntityID, reData.EntityID)
+                        findList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, reData.EntityID)
                         docGuid = RunDebtLetterReport(modPrinting.ViewPrintEnum.Print, findList, False, debtLetterMinDate, newMaxDate, FinancialEntity.DebtLetterTypes.Standard, False, GlobalSettings.UserOptions.AutoCloseDebtLetterPrinterName)
 
                         reData.PrintingStatus = ResidentEvent.PrintingStatusEnum.PrintingProcessSuccess

@@ -84,7 +84,7 @@ Public Class ReportFunctions
 
                         ' The debt is named after the site fund whose ledger reference equals
                         ' this sub-account key.
-                        ThisSubAcct = libLockdown.Globals.GlobalSettings.SiteFunds.Find(libLockdown.FinancialEntityList.FindEnum.LedgerReference, Account.SubAccountKey)
+                        ThisSubAcct = libLockdown.Globals.GlobalSettings.SiteFunds.Find(libLockdown.FinancialEntityList.FindEnum.ByLedgerReference, Account.SubAccountKey)
                         If ThisSubAcct Is Nothing Then
                             AccountsString.Append("Unknown Debt:")
                         Else

@@ -72,7 +72,7 @@ Partial Public Class frmAdminOptions
 
         LANDAVELInterface = New ClbItem
         LANDAVELInterface.DisplayText = "SunGard OSSI"
-        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.SunGard_OSSI
+        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.SunGardOSSI
         Interfaces.Add(LANDAVELInterface)
 
         LANDAVELInterface = New ClbItem
@@ -107,7 +107,7 @@ Partial Public Class frmAdminOptions
 
         LANDAVELInterface = New ClbItem
         LANDAVELInterface.DisplayText = "Southern Software Sync"
-        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.Southern_Software_Sync
+        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.SouthernSoftwareSync
         Interfaces.Add(LANDAVELInterface)
 
         LANDAVELInterface = New ClbItem
@@ -127,7 +127,7 @@ Partial Public Class frmAdminOptions
 
         LANDAVELInterface = New ClbItem
         LANDAVELInterface.DisplayText = "Tiburon LANDAVEL Interface"
-        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.Tiburon_LANDAVELInterface
+        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.TiburonLANDAVELInterface
         Interfaces.Add(LANDAVELInterface)
 
         LANDAVELInterface = New ClbItem
@@ -385,7 +385,7 @@ Partial Public Class frmAdminOptions
 
         LANDAVELInterface = New ClbItem
         LANDAVELInterface.DisplayText = "DSI Evolution Direct"
-        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.DSI_Evolution_Direct
+        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.DSIEvolutionDirect
         Interfaces.Add(LANDAVELInterface)
 
         LANDAVELInterface = New ClbItem
@@ -410,7 +410,7 @@ Partial Public Class frmAdminOptions
 
         LANDAVELInterface = New ClbItem
         LANDAVELInterface.DisplayText = "SMART COP"
-        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.SMART_COP
+        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.SmartCop
         Interfaces.Add(LANDAVELInterface)
 
         LANDAVELInterface = New ClbItem
@@ -495,7 +495,7 @@ Partial Public Class frmAdminOptions
 
         LANDAVELInterface = New ClbItem
         LANDAVELInterface.DisplayText = "Smart Jail"
-        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.Smart_Jail
+        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.SmartJAIL
         Interfaces.Add(LANDAVELInterface)
 
         LANDAVELInterface = New ClbItem
@@ -550,12 +550,12 @@ Partial Public Class frmAdminOptions
 
         LANDAVELInterface = New ClbItem
         LANDAVELInterface.DisplayText = "Jail Guardian"
-        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.JailGuardian
+        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.JailGuardianIO
         Interfaces.Add(LANDAVELInterface)
 
         LANDAVELInterface = New ClbItem
         LANDAVELInterface.DisplayText = "SunGard GA"
-        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.SunGardGA
+        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.SunGardGAIO
         Interfaces.Add(LANDAVELInterface)
 
         LANDAVELInterface = New ClbItem
@@ -605,7 +605,7 @@ Partial Public Class frmAdminOptions
 
         LANDAVELInterface = New ClbItem
         LANDAVELInterface.DisplayText = "DRABEVO Bulk OMS"
-        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.DRABEVO_Bulk_OMS
+        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.DRABEVOBulkOMS
         Interfaces.Add(LANDAVELInterface)
 
         LANDAVELInterface = New ClbItem
@@ -625,7 +625,7 @@ Partial Public Class frmAdminOptions
 
         LANDAVELInterface = New ClbItem
         LANDAVELInterface.DisplayText = "Bee CCS"
-        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.Bee_CCS
+        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.BeeCCS
         Interfaces.Add(LANDAVELInterface)
 
         ' Each later sort re-sorts the whole list. Only the sort after the last Add decides what
@@ -648,7 +648,7 @@ Partial Public Class frmAdminOptions
 
         LANDAVELInterface = New ClbItem
         LANDAVELInterface.DisplayText = "TF Generic"
-        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.TF_Generic
+        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.TFGeneric
         Interfaces.Add(LANDAVELInterface)
 
         ' This sort fixes the final order of the list. Anything added after this line would appear

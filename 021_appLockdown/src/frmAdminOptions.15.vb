@@ -552,7 +552,7 @@ Partial Public Class frmAdminOptions
                     balanceList.Add(tSale.PrimaryEntityID, balanceWriteAmount)
                 End If
 
-                feEntityList.DBFind(False, FinancialEntityList.DBFindEnum.ftLoadByEntityID, tSale.PrimaryEntityID)
+                feEntityList.DBFind(False, FinancialEntityList.DBFindEnum.EntityID, tSale.PrimaryEntityID)
             Next
 
             ' Everything from the header transaction to the last payment is inside one database

@@ -234,7 +234,7 @@ Partial Public Class frmAdminOptions
                     Case libLockdown.TFFileIOBase.Interfaces.Prinebex
                         Globals.GlobalSettings.UserOptions.PrinebexInterfaceEnabled = setItem
 
-                    Case libLockdown.TFFileIOBase.Interfaces.Tiberon
+                    Case libLockdown.TFFileIOBase.Interfaces.Tiburon
                         Globals.GlobalSettings.UserOptions.TiberonInterfaceEnabled = setItem
 
                     Case libLockdown.TFFileIOBase.Interfaces.Wise
@@ -273,10 +273,10 @@ Partial Public Class frmAdminOptions
                     Case libLockdown.TFFileIOBase.Interfaces.SpillmanWS
                         Globals.GlobalSettings.UserOptions.SpillmanWSInterfaceEnabled = setItem
 
-                    Case libLockdown.TFFileIOBase.Interfaces.SpillmanWS_4_6
+                    Case libLockdown.TFFileIOBase.Interfaces.SpillmanWS46
                         Globals.GlobalSettings.UserOptions.SpillmanWS46InterfaceEnabled = setItem
 
-                    Case libLockdown.TFFileIOBase.Interfaces.SpillmanWS_6_2_Plus
+                    Case libLockdown.TFFileIOBase.Interfaces.SpillmanWS62Plus
                         Globals.GlobalSettings.UserOptions.SpillmanWS62PlusInterfaceEnabled = setItem
 
                     Case libLockdown.TFFileIOBase.Interfaces.Dapro
@@ -312,7 +312,7 @@ Partial Public Class frmAdminOptions
                     Case libLockdown.TFFileIOBase.Interfaces.LEMS
                         Globals.GlobalSettings.UserOptions.LEMSInterfaceEnabled = setItem
 
-                    Case libLockdown.TFFileIOBase.Interfaces.DSIEvoluationDirect
+                    Case libLockdown.TFFileIOBase.Interfaces.DSIEvolutionDirect
                         Globals.GlobalSettings.UserOptions.DSIEvolutionDirectInterfaceEnabled = setItem
 
                     Case libLockdown.TFFileIOBase.Interfaces.Lanrerel

@@ -39,7 +39,7 @@ Partial Public Class frmAdminOptions
         '   SKU & Qty Only
         dtiItem = New Infragistics.Win.ValueListItem
         dtiItem.DisplayText = "SKU & Qty Only"
-        dtiItem.DataValue = libLockdown.TFFileIOBase.POExportFormats.SKUQtyOnly
+        dtiItem.DataValue = libLockdown.TFFileIOBase.POExportFormats.SKUAndQtyOnly
         cmbPOExportFormat.Items.Add(dtiItem)
         If dtiItem.DataValue = libLockdown.Globals.GlobalSettings.UserOptions.POExportFormat Then cmbPOExportFormat.SelectedIndex = 1
 

@@ -46,7 +46,7 @@ Public Class frmAdvancedBondEdit
             End If
 
             Dim fList = New libLockdown.FinancialEntityList
-            fList.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.FinancialEntityID, _Bond.PrimaryEntityID)
+            fList.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityID, _Bond.PrimaryEntityID)
 
             ' Nonresident bonds cannot have their fee toggled.
             If fList(0).ResidentSubGroup = libLockdown.FinancialEntity.ResidentSubGroups.Nonresident Then

@@ -78,7 +78,7 @@ Public Class frmBalanceTransfer
                     If GlobalSettings.UserOptions.DebitCardLibrary = DebitCardLibraryEnum.Swank Then
                         nmAmount.MaxValue = GetCardBalance(WRProperty.Item(0).ItemNumber)
                     Else
-                        nmAmount.MaxValue = libDebitCards.ModGeneral.GetvirtualCardBalance(GlobalSettings.UserOptions.CreditCardSiteCode, Resident.GUIDRef, GlobalSettings.UserOptions.TransysaClientID, GlobalSettings.UserOptions.TransysaVirtualANI, GlobalSettings.UserOptions.TransysaVirtualAgentNumber, GetServiceAnswerComponents(Of libDebitCards.SecureDebitCards.AccessTokenAnswerComponents)(GetCreds)) / 100
+                        nmAmount.MaxValue = libDebitCards.ModGeneral.GetvirtualCardBalance(GlobalSettings.UserOptions.CreditCardSiteCode, Resident.GUIDRef, GlobalSettings.UserOptions.TransysaClientID, GlobalSettings.UserOptions.TransysaVirtualANI, GlobalSettings.UserOptions.TransysaVirtualAgentNumber, WSTokenManager.GetServiceAnswerComponents(Of libDebitCards.SecureDebitCards.AccessTokenAnswerComponents)(GetCreds)) / 100
                     End If
                 Else
                     ' In demo mode no card service is called; the resident's primary account

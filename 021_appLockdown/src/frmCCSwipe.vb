@@ -278,7 +278,7 @@ Public Class frmCCSwipe
                     Dim sResID As String
                     Dim GiftCardFund As FinancialEntity
                     Dim GiftCardFinancialEntities As New libLockdown.FinancialEntityList
-                    GiftCardFinancialEntities.DBFind(True, FinancialEntityList.DBFindEnum.ID, libLockdown.Globals.GlobalSettings.UserOptions.GiftCardEntityID)
+                    GiftCardFinancialEntities.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, libLockdown.Globals.GlobalSettings.UserOptions.GiftCardEntityID)
                     If GiftCardFinancialEntities.Count > 0 Then
                         GiftCardFund = GiftCardFinancialEntities(0)
                     Else

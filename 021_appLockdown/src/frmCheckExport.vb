@@ -357,7 +357,7 @@ Public Class frmCheckExport
                             Else
                                 MsgBox("Positive Pay Exported to server", , "Positive Pay")
                             End If
-                        Case TFFileIOBase.PositivePayFormats.NationalExchangeBank
+                        Case TFFileIOBase.PositivePayFormats.NationalExchange
                             Dim PPFNEB As New PositivePayNationalExchange
                             Dim PayPayChecks As New TransactionList
                             Dim ExportFolder As String = Globals.GlobalSettings.UserOptions.PositivePayExportFolder

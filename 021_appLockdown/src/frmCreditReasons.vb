@@ -285,7 +285,7 @@ Public Class frmCreditReasons
 
                 _CurrentCreditReasonID = cmbReasons.SelectedItem.DataValue
 
-                Dim cr As CreditReason = _CreditReasons.Find(CreditReasonList.FindEnum.CreditReasonID, _CurrentCreditReasonID)
+                Dim cr As CreditReason = _CreditReasons.Find(CreditReasonList.FindEnum.ByCreditReasonID, _CurrentCreditReasonID)
 
                 chkActive.Checked = cr.IsActive
 
@@ -373,7 +373,7 @@ Public Class frmCreditReasons
 
                     If crl.Count = 1 Then
 
-                        Dim cr As CreditReason = crl.Find(CreditReasonList.FindEnum.CreditReasonID, _CurrentCreditReasonID)
+                        Dim cr As CreditReason = crl.Find(CreditReasonList.FindEnum.ByCreditReasonID, _CurrentCreditReasonID)
                         cr.IsActive = chkActive.Checked
                         cr.UserIDUpdate = CInt(GlobalSettings.CurrentUser.UserID)
 

@@ -90,7 +90,7 @@ Public Class frmDebitFundEdit
     Private Sub UcAccountFind1_AccountSelected(ByVal Entity As FinancialEntity, ByVal Committed As Boolean) Handles UcAccountFind1.AccountSelected
         ' Reloads the fund by ID into _FundList, so edits work on the stored record rather than
         ' the finder's copy.
-        _FundList.DBFind(True, FinancialEntityList.DBFindEnum.FindByID, Entity.EntityID)
+        _FundList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Entity.EntityID)
         _Fund = _FundList.Item(0)
         UpdateDisplay()
 

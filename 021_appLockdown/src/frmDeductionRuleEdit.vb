@@ -105,7 +105,7 @@ Public Class frmDeductionRuleEdit
                 Me.Height = 390
                 pnlFixedAmount.Visible = True
                 pnlFixedAmount.BringToFront()
-            Case DeductionRule.WRDeductionRuleEnum.Fixed_Amount_Interval
+            Case DeductionRule.WRDeductionRuleEnum.Fixed_Amount_On_Interval
                 Me.Height = 438
                 pnlFixedAmountInterval.Visible = True
                 pnlFixedAmountInterval.BringToFront()
@@ -287,7 +287,7 @@ Public Class frmDeductionRuleEdit
                     ' Currency amounts pass through unscaled. The editors hold cents, as the
                     ' designer value 1000 shows as "$10.00".
                     _CurrentRule.RuleAmount = nmFixedAmount.Value
-                Case DeductionRule.WRDeductionRuleEnum.Fixed_Amount_Interval
+                Case DeductionRule.WRDeductionRuleEnum.Fixed_Amount_On_Interval
                     _CurrentRule.RuleAmount = nmFAIAmount.Value
                     _CurrentRule.IntervalLength = nmFAIIntervalLength.Value
                     _CurrentRule.IntervalType = CType(cmbFAIIntervalType.SelectedItem.DataValue, IDeductionRule.IntervalTypeEnum)
@@ -392,7 +392,7 @@ Public Class frmDeductionRuleEdit
 
                 ' Both types of each pair share RuleAmount, so both panels are prefilled and
                 ' switching between them keeps the amount.
-                Case DeductionRule.WRDeductionRuleEnum.Fixed_Amount, DeductionRule.WRDeductionRuleEnum.Fixed_Amount_Interval
+                Case DeductionRule.WRDeductionRuleEnum.Fixed_Amount, DeductionRule.WRDeductionRuleEnum.Fixed_Amount_On_Interval
                     nmFixedAmount.Value = _CurrentRule.RuleAmount
                     nmFAIAmount.Value = _CurrentRule.RuleAmount
                     nmFAIIntervalLength.Value = _CurrentRule.IntervalLength

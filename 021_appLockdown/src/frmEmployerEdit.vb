@@ -31,7 +31,7 @@ Public Class frmEmployerEdit
             _Customer = value
 
             _Details = New CustomerDetailList
-            _Details.DBFind(libLockdown.CustomerDetailList.DBFindEnum.Find_EntityID, _Customer.EntityID)
+            _Details.DBFind(libLockdown.CustomerDetailList.DBFindEnum.ByEntityID, _Customer.EntityID)
 
             ' Only the first detail row is used; with none, the screen falls back to the global
             ' defaults.
@@ -127,12 +127,12 @@ Public Class frmEmployerEdit
 
                 ' Existing employers are reloaded, so the edits land on that copy rather than on
                 ' the object passed in.
-                aList.DBFind(True, FinancialEntityList.DBFindEnum.Find_EntityID, _Customer.EntityID)
+                aList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _Customer.EntityID)
                 If aList.Count > 0 Then
 
                     novoCustomer = aList.Item(0)
 
-                    dList.DBFind(libLockdown.CustomerDetailList.DBFindEnum.Find_EntityID, _Customer.EntityID)
+                    dList.DBFind(libLockdown.CustomerDetailList.DBFindEnum.ByEntityID, _Customer.EntityID)
 
                     If dList.Count > 0 Then
                         od = dList.Item(0)

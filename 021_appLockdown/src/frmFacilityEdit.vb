@@ -191,7 +191,7 @@ Public Class frmFacilityEdit
     End Sub
     Private Sub LoadUserCombo()
         cmbUsers.Items.Clear()
-        _Users.DBFind(UserList.DBFindEnum.FindAll, 0)
+        _Users.DBFind(UserList.DBFindEnum.AllUsers, 0)
         Dim i As New Infragistics.Win.ValueListItem
         i.DisplayText = "All"
         ' "All" uses DataValue 0, which ValidateUsers treats as no restriction. It is the default

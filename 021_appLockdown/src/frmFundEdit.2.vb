@@ -237,7 +237,7 @@ Partial Public Class frmFundEdit
     ''' item is the selection.
     ''' </summary>
     Private Sub UcAccountFind1_AccountSelected(ByVal Entity As libLockdown.FinancialEntity, ByVal Committed As Boolean) Handles UcAccountFind1.AccountSelected
-        _FundList.DBFind(True, FinancialEntityList.DBFindEnum.FindByEntityID, Entity.EntityID)
+        _FundList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Entity.EntityID)
         _Fund = _FundList(0)
         UpdateDisplay()
         If Committed Then
@@ -409,9 +409,9 @@ Partial Public Class frmFundEdit
     Private Sub frmFundEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         UcAccountFind1.AutoSelectNextControl = True
         If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.SeeInvisibleFunds) Then
-            _DisplayFundList.DBFind(True, FinancialEntityList.DBFindEnum.FindAllByEntityGroup, FinancialEntity.EntityGroupEnum.Fund, False)
+            _DisplayFundList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Fund, False)
         Else
-            _DisplayFundList.DBFind(True, FinancialEntityList.DBFindEnum.FindAllByEntityGroup, FinancialEntity.EntityGroupEnum.Fund)
+            _DisplayFundList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Fund)
         End If
         _DisplayFundList.ActivateFilter("", "Name ASC", DataViewRowState.CurrentRows)
         _Users.DBFind(UserList.DBFindEnum.FindByLocationID, 0)

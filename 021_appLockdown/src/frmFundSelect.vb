@@ -29,7 +29,7 @@ Public Class frmFundSelect
 
         Me.cmbImportSite.Clear()
 
-        ImportFunds.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.ActiveByEntityGroup, libLockdown.FinancialEntity.EntityGroupEnum.Corporations, True)
+        ImportFunds.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.ActiveGroup, libLockdown.FinancialEntity.EntityGroupEnum.Corporations, True)
         ImportFunds.ActivateFilter("", "Name ASC", System.Data.DataViewRowState.CurrentRows)
 
         For Each tmpImportFund As libLockdown.FinancialEntity In ImportFunds

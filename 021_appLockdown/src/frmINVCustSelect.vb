@@ -17,7 +17,7 @@ Public Class frmINVCustSelect
 
     Private Sub frmINVCustSelect_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Customer = Nothing
-        _Customers.DBFind(True, FinancialEntityList.DBFindEnum.GetAllByGroup, FinancialEntity.EntityGroupEnum.Customer)
+        _Customers.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Customer)
         _Customers.ActivateFilter("IsActive=1", "Name ASC", DataViewRowState.CurrentRows)
         gridCustomers.DataSource = _Customers
         gridCustomers.DataBind()

@@ -24,7 +24,7 @@ Public Class frmINVImportPurchaseOrder
     Private Sub frmINVImportPurchaseOrder_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         If Type = PurchaseOrderType.PurchaseOrderReceipt Then Text = "Import Purchase Order Receipt" Else Text = "Import Purchase Order"
         Dim customers As New FinancialEntityList
-        customers.DBFind(True, FinancialEntityList.DBFindEnum.GetAllByGroup, FinancialEntity.EntityGroupEnum.Customer)
+        customers.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Customer)
         cmbCustomer.Items.Clear()
         cmbCustomer.Items.Add(Nothing, "(None)")
         For Each customer As FinancialEntity In customers

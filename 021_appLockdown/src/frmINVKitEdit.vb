@@ -61,7 +61,7 @@ Public Class frmINVKitEdit
                 For Each KitProduct As KitProducts In _KitProducts
                     ' Removed components are skipped, so their products can be picked again.
                     If KitProduct.DataRow.RowState <> DataRowState.Deleted Then
-                        Dim ThisProduct As Product = _Products.Find(ProductList.FindEnum.FindProductID, KitProduct.PartProductID)
+                        Dim ThisProduct As Product = _Products.Find(ProductList.FindEnum.ByProductID, KitProduct.PartProductID)
                         If ThisProduct IsNot Nothing Then
                             ' Terms are joined with "and", e.g. "ProductID <> 5 and ProductID <> 8
                             ' ".

@@ -70,7 +70,7 @@ Public Class frmINVKitProducts
         For Each xPart In KitProducts
             ' Deleted parts stay in the collection with a Deleted row state and must not be shown.
             If xPart.DataRow.RowState <> DataRowState.Deleted Then
-                Products.DBFind(False, ProductList.DBFindEnum.ProductID, xPart.PartProductID)
+                Products.DBFind(False, ProductList.DBFindEnum.ByProductID, xPart.PartProductID)
             End If
         Next
         Products.ActivateFilter("", "OrderCode ASC", DataViewRowState.CurrentRows)
@@ -109,7 +109,7 @@ Public Class frmINVKitProducts
             If MessageBox.Show("Are you sure you want to remove " & gridProducts.Selected.Rows(0).Cells("ShortDescription").Text & " from the kit?", _
                "Confirm Delete", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Yes Then
 
-                xPart = KitProducts.Find(libLockdown.KitProductsList.FindEnum.PartProductID, gridProducts.Selected.Rows(0).Cells("ProductID").Text)
+                xPart = KitProducts.Find(libLockdown.KitProductsList.FindEnum.ByPartProductID, gridProducts.Selected.Rows(0).Cells("ProductID").Text)
                 If xPart Is Nothing Then
                     MessageBox.Show("The Kit Part cannot be found", "Lockdown", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Else
@@ -145,7 +145,7 @@ Public Class frmINVKitProducts
             Exit Sub
         End If
         If gridProducts.Selected.Rows.Count > 0 Then
-            Dim xPart As KitProducts = KitProducts.Find(libLockdown.KitProductsList.FindEnum.PartProductID, gridProducts.Selected.Rows(0).Cells("ProductID").Text)
+            Dim xPart As KitProducts = KitProducts.Find(libLockdown.KitProductsList.FindEnum.ByPartProductID, gridProducts.Selected.Rows(0).Cells("ProductID").Text)
             Dim f As frmINVKitEdit = New frmINVKitEdit(xPart, KitProducts, frmINVKitEdit.KitEditMode.EditEntry)
             f.ShowDialog()
             LoadKitProducts()

@@ -89,12 +89,12 @@ Partial Public Class frmINVPriceListEdit
                                             Case PriceList.MarkupMethodEnum.MarkonPercentage
                                                 e.Cell.Row.Cells.Item("MarkupPercent").Value = ProductPrice.MarkonPercentage(lProductPrice.SitePrice, lProductPrice.ResidentPrice)
 
-                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pMarkupPercent)
+                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.MarkupPercent)
 
                                             Case PriceList.MarkupMethodEnum.MarkupPercentage
                                                 e.Cell.Row.Cells.Item("MarkupPercent").Value = ProductPrice.MarkupPercentage(lProductPrice.SitePrice, lProductPrice.ResidentPrice)
 
-                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pMarkupPercent)
+                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.MarkupPercent)
 
                                             ' Under the copy methods, site and resident prices are
                                             ' kept equal, so a resident edit is pushed back into
@@ -102,7 +102,7 @@ Partial Public Class frmINVPriceListEdit
                                             Case PriceList.MarkupMethodEnum.CopySitePriceToAllAndTax, PriceList.MarkupMethodEnum.CopySitePriceToResidentAndWebAndTax, PriceList.MarkupMethodEnum.CopySitePriceToResidentAndWebAndTaxAndVendAndTax, PriceList.MarkupMethodEnum.SiteMarkonPercentageAndTaxAndResMarkupAndTax, PriceList.MarkupMethodEnum.CopySitePriceToResidentAndVendAndTax
                                                 e.Cell.Row.Cells.Item("SitePrice").Value = e.Cell.Row.Cells.Item("ResidentPrice").Value
 
-                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pSitePrice)
+                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.SitePrice)
 
                                             ' The tax-inclusive methods derive the resident price
                                             ' from the site price. A direct resident edit leaves
@@ -118,11 +118,11 @@ Partial Public Class frmINVPriceListEdit
                                                 If (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.pSitePriceCalculateOnResidentPrice) Then
                                                     e.Cell.Row.Cells.Item("MarkupPercent").Value = ProductPrice.MarkupPercentage(lProductPrice.SitePrice, lProductPrice.ResidentPrice)
 
-                                                    UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pMarkupPercent)
+                                                    UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.MarkupPercent)
                                                 ElseIf (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.pSitePriceCalculateOnWebPrice) Then
                                                     e.Cell.Row.Cells.Item("MarkupPercent").Value = ProductPrice.MarkonPercentage(lProductPrice.SitePrice, lProductPrice.ResidentPrice)
 
-                                                    UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pMarkupPercent)
+                                                    UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.MarkupPercent)
                                                 End If
 
                                                 ' WebPrice follows the resident price only while its
@@ -131,18 +131,18 @@ Partial Public Class frmINVPriceListEdit
                                                 If gridProducts.DisplayLayout.Bands(0).Columns.Item("WebPrice").Hidden = False And gridProducts.DisplayLayout.Bands(0).Columns.Item("WebPrice").CellActivation = Activation.NoEdit Then
                                                     e.Cell.Row.Cells.Item("WebPrice").Value = e.Cell.Row.Cells.Item("ResidentPrice").Value
 
-                                                    UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pWebPrice)
+                                                    UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.WebPrice)
                                                 End If
 
                                             Case PriceList.MarkupMethodEnum.SitePriceToResidentWebAndVendAutoCalculatedPrice
                                                 If (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.pSitePriceCalculateOnResidentPrice) Then
                                                     e.Cell.Row.Cells.Item("MarkupPercent").Value = ProductPrice.MarkupPercentage(lProductPrice.SitePrice, lProductPrice.ResidentPrice)
 
-                                                    UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pMarkupPercent)
+                                                    UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.MarkupPercent)
                                                 ElseIf (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.pSitePriceCalculateOnWebPrice) Then
                                                     e.Cell.Row.Cells.Item("MarkupPercent").Value = ProductPrice.MarkonPercentage(lProductPrice.SitePrice, lProductPrice.ResidentPrice)
 
-                                                    UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pMarkupPercent)
+                                                    UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.MarkupPercent)
                                                 End If
 
                                                 ' The same rule applies to VendPrice under this
@@ -151,7 +151,7 @@ Partial Public Class frmINVPriceListEdit
                                                 If gridProducts.DisplayLayout.Bands(0).Columns.Item("VendPrice").Hidden = False And gridProducts.DisplayLayout.Bands(0).Columns.Item("VendPrice").CellActivation = Activation.NoEdit Then
                                                     e.Cell.Row.Cells.Item("VendPrice").Value = e.Cell.Row.Cells.Item("ResidentPrice").Value
 
-                                                    UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pVendPrice)
+                                                    UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.VendPrice)
                                                 End If
                                         End Select
 
@@ -165,7 +165,7 @@ Partial Public Class frmINVPriceListEdit
 
                             lProductPrice.SitePrice = (e.Cell.Row.Cells.Item("SitePrice").Value * 100)
 
-                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pSitePrice)
+                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.SitePrice)
 
                             _WarnOnSave = True
 
@@ -214,7 +214,7 @@ Partial Public Class frmINVPriceListEdit
                                                 If gridProducts.DisplayLayout.Bands(0).Columns.Item("WebPrice").CellActivation = Activation.NoEdit Then
                                                     e.Cell.Row.Cells.Item("WebPrice").Value = e.Cell.Row.Cells.Item("SitePrice").Value
 
-                                                    UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pWebPrice)
+                                                    UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.WebPrice)
                                                 End If
 
                                                 ' The VendPrice copy is controlled by the WebPrice
@@ -222,7 +222,7 @@ Partial Public Class frmINVPriceListEdit
                                                 If gridProducts.DisplayLayout.Bands(0).Columns.Item("WebPrice").CellActivation = Activation.NoEdit Then
                                                     e.Cell.Row.Cells.Item("VendPrice").Value = e.Cell.Row.Cells.Item("SitePrice").Value
 
-                                                    UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pVendPrice)
+                                                    UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.VendPrice)
                                                 End If
 
                                             Case PriceList.MarkupMethodEnum.SitePriceToResAsResidentPrice
@@ -264,7 +264,7 @@ Partial Public Class frmINVPriceListEdit
                             ' percentage-based methods.
                             lProductPrice.ExemptAmount = e.Cell.Row.Cells.Item("ExemptAmountUnbound").Value * 100
 
-                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pExemptAmount)
+                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.ExemptAmount)
 
                             _WarnOnSave = True
 
@@ -306,7 +306,7 @@ Partial Public Class frmINVPriceListEdit
                             ' only those two methods recalculate.
                             lProductPrice.TaxExemptAmount = e.Cell.Row.Cells.Item("TaxExemptAmountUnbound").Value * 100
 
-                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pTaxExemptAmount)
+                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.TaxExemptAmount)
 
                             _WarnOnSave = True
 
@@ -343,7 +343,7 @@ Partial Public Class frmINVPriceListEdit
                             ' it.
                             lProductPrice.MarkupPercent = (e.Cell.Row.Cells.Item("MarkupPercent").Value / 100)
 
-                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pMarkupPercent)
+                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.MarkupPercent)
 
                             If lProductPrice.IsAutoPrice = True Then
                                 If _AutoMarkInProgress = False Then
@@ -412,12 +412,12 @@ Partial Public Class frmINVPriceListEdit
                         Case "IsAutoPrice"
                             lProductPrice.IsAutoPrice = e.Cell.Row.Cells.Item("IsAutoPrice").Value
 
-                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pAutoPrice)
+                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.IsAutoPrice)
 
                         Case "IsIndigent"
                             lProductPrice.IsIndigent = e.Cell.Row.Cells.Item("IsIndigent").Value
 
-                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pIsIndigent)
+                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.IsIndigent)
 
                         Case "Tax"
                             lProductPrice.IsTaxable = e.Cell.Row.Cells.Item("Tax").Value
@@ -684,7 +684,7 @@ Partial Public Class frmINVPriceListEdit
                             If IsNumeric(e.Cell.Row.Cells.Item("PickList").Value) Then
                                 lProductPrice.PickList = e.Cell.Row.Cells.Item("PickList").Value
 
-                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pPickList)
+                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.Picklist)
                             End If
                         Case "DisplayMass"
                             ' The displayed mass is compared with the value recorded for this
@@ -707,7 +707,7 @@ Partial Public Class frmINVPriceListEdit
                                 ' turns it into the unit stored on the product.
                                 lProductPrice.Mass = ConvertMassToSave(lNewMass)
 
-                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pMass)
+                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.Mass)
                             End If
 
                         Case "DisplayVolume"
@@ -729,18 +729,18 @@ Partial Public Class frmINVPriceListEdit
                             If blnHasChanged Then
                                 lProductPrice.Volume = ConvertVolumeToSave(lNewVolume)
 
-                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pVolume)
+                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.Volume)
                             End If
 
                         Case "IsActiveWeb"
                             lProductPrice.IsActiveWeb = e.Cell.Row.Cells.Item("IsActiveWeb").Value
 
-                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pIsActiveWeb)
+                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.IsActiveWeb)
 
                         Case "WebPrice"
                             lProductPrice.WebPrice = (e.Cell.Row.Cells.Item("WebPrice").Value * 100)
 
-                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pWebPrice)
+                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.WebPrice)
 
                             ' Unlike the resident price, a web price edit recomputes
                             ' WebMarkupPercent whether or not the product is auto-priced, and
@@ -753,11 +753,11 @@ Partial Public Class frmINVPriceListEdit
                                 If (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.pSitePriceCalculateOnResidentPrice) Then
                                     e.Cell.Row.Cells.Item("WebMarkupPercent").Value = ProductPrice.MarkupPercentage(lProductPrice.SitePrice, lProductPrice.WebPrice)
 
-                                    UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pWebMarkupPercent)
+                                    UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.WebMarkupPercent)
                                 ElseIf (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.pSitePriceCalculateOnWebPrice) Then
                                     e.Cell.Row.Cells.Item("WebMarkupPercent").Value = ProductPrice.MarkonPercentage(lProductPrice.SitePrice, lProductPrice.WebPrice)
 
-                                    UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pWebMarkupPercent)
+                                    UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.WebMarkupPercent)
                                 End If
 
                                 _AutoMarkInProgress = False
@@ -768,7 +768,7 @@ Partial Public Class frmINVPriceListEdit
                             ' 15 is stored as 0.15.
                             lProductPrice.WebMarkupPercent = e.Cell.Row.Cells.Item("WebMarkupPercent").Value / 100
 
-                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pWebMarkupPercent)
+                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.WebMarkupPercent)
 
                             If lProductPrice.IsAutoPrice Then
                                 ' This sets the flag without first checking it, unlike the price
@@ -786,11 +786,11 @@ Partial Public Class frmINVPriceListEdit
                                             If (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.pSitePriceCalculateOnResidentPrice) Then
                                                 e.Cell.Row.Cells.Item("WebPrice").Value = ProductPrice.MarkupPrice(lProductPrice.SitePrice, lProductPrice.WebMarkupPercent, lProductPrice.ExemptAmount) / 100
 
-                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pWebPrice)
+                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.WebPrice)
                                             ElseIf (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.pSitePriceCalculateOnWebPrice) Then
                                                 e.Cell.Row.Cells.Item("WebPrice").Value = ProductPrice.MarkonPrice(lProductPrice.SitePrice, lProductPrice.WebMarkupPercent, lProductPrice.ExemptAmount) / 100
 
-                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pWebPrice)
+                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.WebPrice)
                                             End If
 
                                     End Select
@@ -802,13 +802,13 @@ Partial Public Class frmINVPriceListEdit
                         Case "IsActiveVend"
                             lProductPrice.IsActiveVend = e.Cell.Row.Cells.Item("IsActiveVend").Value
 
-                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pIsActiveVend)
+                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.IsActiveVend)
 
                         Case "VendPrice"
                             ' The vend price is stored in hundredths like the other prices.
                             lProductPrice.VendPrice = (e.Cell.Row.Cells.Item("VendPrice").Value * 100)
 
-                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pVendPrice)
+                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.VendPrice)
 
                             If _AutoMarkInProgress = False Then
                                 _AutoMarkInProgress = True
@@ -816,11 +816,11 @@ Partial Public Class frmINVPriceListEdit
                                 If (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.pSitePriceCalculateOnResidentPrice) Then
                                     e.Cell.Row.Cells.Item("VendMarkupPercent").Value = ProductPrice.MarkupPercentage(lProductPrice.SitePrice, lProductPrice.VendPrice)
 
-                                    UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pVendMarkupPercent)
+                                    UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.VendMarkupPercent)
                                 ElseIf (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.pSitePriceCalculateOnWebPrice) Then
                                     e.Cell.Row.Cells.Item("VendMarkupPercent").Value = ProductPrice.MarkonPercentage(lProductPrice.SitePrice, lProductPrice.VendPrice)
 
-                                    UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pVendMarkupPercent)
+                                    UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.VendMarkupPercent)
                                 End If
 
                                 _AutoMarkInProgress = False
@@ -830,7 +830,7 @@ Partial Public Class frmINVPriceListEdit
                         Case "VendMarkupPercent"
                             lProductPrice.VendMarkupPercent = e.Cell.Row.Cells.Item("VendMarkupPercent").Value / 100
 
-                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pVendMarkupPercent)
+                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.VendMarkupPercent)
 
                             If lProductPrice.IsAutoPrice Then
                                 ' Same pattern as the web markup branch: the flag is forced on so
@@ -846,11 +846,11 @@ Partial Public Class frmINVPriceListEdit
                                             If (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.pSitePriceCalculateOnResidentPrice) Then
                                                 e.Cell.Row.Cells.Item("VendPrice").Value = ProductPrice.MarkupPrice(lProductPrice.SitePrice, lProductPrice.VendMarkupPercent, lProductPrice.ExemptAmount) / 100
 
-                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pVendPrice)
+                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.VendPrice)
                                             ElseIf (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.pSitePriceCalculateOnWebPrice) Then
                                                 e.Cell.Row.Cells.Item("VendPrice").Value = ProductPrice.MarkonPrice(lProductPrice.SitePrice, lProductPrice.VendMarkupPercent, lProductPrice.ExemptAmount) / 100
 
-                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pVendPrice)
+                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.VendPrice)
                                             End If
 
                                     End Select

@@ -29,8 +29,8 @@ Partial Public Class frmINVPriceListEdit
         ' The flag stays set only while the cells below are being filled from the stored price.
         _InitializeRowInProgress = True
 
-        Dim myProduct As Product = Products.Find(ProductList.FindEnum.ProductID, e.Row.Cells("ProductID").Value)
-        Dim myProductPrice As ProductPrice = ProductPrices.Find(ProductPriceList.FindEnum.ProductID, myProduct.ProductID)
+        Dim myProduct As Product = Products.Find(ProductList.FindEnum.ByProductID, e.Row.Cells("ProductID").Value)
+        Dim myProductPrice As ProductPrice = ProductPrices.Find(ProductPriceList.FindEnum.ByProductID, myProduct.ProductID)
 
         e.Row.Cells("Use").Value = myProductPrice.IsActive
         e.Row.Cells("OutOfStock").Value = myProductPrice.OutOfStock

@@ -50,7 +50,7 @@ Partial Public Class frmINVProductEdit
             ' Products with no saved ID (zero or less) have no stored UPCs, so the list is cleared
             ' instead of queried.
             If _Product.ProductID > 0 Then
-                _UPCs.DBFind(ProductUPCList.DBFindEnum.ProductID, _Product.ProductID)
+                _UPCs.DBFind(ProductUPCList.DBFindEnum.ByProductID, _Product.ProductID)
             Else
                 _UPCs.Clear()
             End If
@@ -114,7 +114,7 @@ Partial Public Class frmINVProductEdit
     ''' </summary>
     Private Sub SecurityDisplay()
 
-        Dim bSecAllowed As Boolean = GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ProductEdit)
+        Dim bSecAllowed As Boolean = GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ProductEditing)
         Dim bProdPriceEdit = GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ProductPriceEdit)
 
         txtShortDescription.Enabled = bSecAllowed Or bProdPriceEdit
@@ -162,7 +162,7 @@ Partial Public Class frmINVProductEdit
 
         Dim invlist As New FinancialEntityList
 
-        invlist.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroupId, FinancialEntity.EntityGroupEnum.Inventory)
+        invlist.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory)
 
         ' Cost and quantity figures are shown only when exactly one inventory entity exists, and
         ' are computed against that entity as of now.
@@ -488,7 +488,7 @@ Partial Public Class frmINVProductEdit
     ''' </summary>
     Private Sub DisplayInventoryLocations()
         Dim locations As New FinancialEntityList
-        locations.DBFind(True, FinancialEntityList.DBFindEnum.GetAllByGroup, FinancialEntity.EntityGroupEnum.Inventory)
+        locations.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory)
         cmbInventoryLocations.Items.Clear()
         For Each loc As FinancialEntity In locations
             cmbInventoryLocations.Items.Add(loc, loc.DisplayName)

@@ -33,7 +33,7 @@ Public Class frmINVVendorCompareReport
         lngIndex = lngIndex + 1
 
         'get vendors from database
-        _Vendors.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroupID, FinancialEntity.EntityGroupEnum.Vendors)
+        _Vendors.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Vendor)
 
         'only include active vendors
         _Vendors.ActivateFilter("IsActive=1", "Name ASC", DataViewRowState.CurrentRows)

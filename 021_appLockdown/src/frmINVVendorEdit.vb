@@ -26,7 +26,7 @@ Public Class frmINVVendorEdit
             If (value Is Nothing) Then Throw New ArgumentException("Vendor is Nothing.")
             _Vendor = value
             _Details = New VendorDetailList()
-            _Details.DBFind(VendorDetailList.DBFindEnum.ByEntity, _Vendor.EntityID)
+            _Details.DBFind(VendorDetailList.DBFindEnum.ByEntityID, _Vendor.EntityID)
             ' Only the first detail row is used, both here and when saving.
             If _Details.Count > 0 Then
                 _Detail = _Details.Item(0)
@@ -113,11 +113,11 @@ Public Class frmINVVendorEdit
             Else
                 ' Existing vendors are reloaded and only the form fields are copied onto that
                 ' copy. Any other change made to _Vendor in memory is not saved.
-                vendorList.DBFind(True, FinancialEntityList.DBFindEnum.ByEntityID, _Vendor.EntityID)
+                vendorList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _Vendor.EntityID)
                 If vendorList.Count > 0 Then
                     entity = vendorList.Item(0)
 
-                    dc.DBFind(VendorDetailList.DBFindEnum.ByEntity, _Vendor.EntityID)
+                    dc.DBFind(VendorDetailList.DBFindEnum.ByEntityID, _Vendor.EntityID)
                     If dc.Count > 0 Then
                         d = dc.Item(0)
                     Else

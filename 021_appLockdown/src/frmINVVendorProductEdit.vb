@@ -247,7 +247,7 @@ Public Class frmINVVendorProductEdit
         ' Products are queried once per form and reused for each following entry.
         If _Products Is Nothing Then
             _Products = New libLockdown.ProductList
-            _Products.DBFind(True, libLockdown.ProductList.DBFindEnum.cp_All, 0)
+            _Products.DBFind(True, libLockdown.ProductList.DBFindEnum.All, 0)
             _Products.ActivateFilter("", "OrderCode ASC", DataViewRowState.CurrentRows)
         End If
 

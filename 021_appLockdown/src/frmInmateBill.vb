@@ -468,7 +468,7 @@ Public Class frmInmateBill
             Dim list As New FinancialEntityList
             ' The pay-to account is reloaded by EntityID so current account data is used. If it no
             ' longer exists, the form is left unchanged.
-            list.DBFind(True, FinancialEntityList.DBFindEnum.fromEntityID, saved.EntityID)
+            list.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, saved.EntityID)
             If list.Count > 0 Then
                 Dim payEntity As FinancialEntity = list(0)
 

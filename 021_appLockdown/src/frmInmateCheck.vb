@@ -35,7 +35,7 @@ Partial Public Class frmInmateCheck
                     ' was.
                     If PrimaryEntity.EntityID <> 0 Then
                         Dim q As New ContactList
-                        q.DBFind(ContactList.DBFindEnum.dbEntityID, PrimaryEntity.EntityID)
+                        q.DBFind(ContactList.DBFindEnum.ByEntityID, PrimaryEntity.EntityID)
                         q.ActivateFilter("IsActive = 1", "Type ASC, LastName ASC, FirstName ASC, ContactID ASC", DataViewRowState.CurrentRows)
                         UcCheck1.ContactList = q
                     End If
@@ -193,7 +193,7 @@ Partial Public Class frmInmateCheck
                             Dim tCount As Integer = decTransID.Length - 1
                             For i As Integer = 0 To tCount
                                 If decTransID(i) > 0 Then
-                                    tList.DBFind(True, TransactionList.DBFindEnum.dbTransactionByID, decTransID(i))
+                                    tList.DBFind(True, TransactionList.DBFindEnum.TransactionByID, decTransID(i))
                                     ' Each transfer is linked to the check's transaction as its
                                     ' parent.
                                     tList.Item(0).ParentTransactionID = o

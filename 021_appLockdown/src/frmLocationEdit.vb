@@ -55,25 +55,25 @@ Public Class frmLocationEdit
 
         ' Each pass filters the full list by one type. DeactivateFilter must run before the next
         ' filter.
-        _Locations.ActivateFilter("Type = " & LocationType.enuLoc1, "Name ASC", System.Data.DataViewRowState.CurrentRows)
+        _Locations.ActivateFilter("Type = " & libLockdown.Location.LocationType.Location1, "Name ASC", System.Data.DataViewRowState.CurrentRows)
         For Each L In _Locations
             lbLocation1.Items.Add(L.Name)
         Next
         _Locations.DeactivateFilter()
 
-        _Locations.ActivateFilter("Type = " & LocationType.enuLoc2, "Name ASC", System.Data.DataViewRowState.CurrentRows)
+        _Locations.ActivateFilter("Type = " & libLockdown.Location.LocationType.Location2, "Name ASC", System.Data.DataViewRowState.CurrentRows)
         For Each L In _Locations
             lbLocation2.Items.Add(L.Name)
         Next
         _Locations.DeactivateFilter()
 
-        _Locations.ActivateFilter("Type = " & LocationType.enuLoc3, "Name ASC", System.Data.DataViewRowState.CurrentRows)
+        _Locations.ActivateFilter("Type = " & libLockdown.Location.LocationType.Location3, "Name ASC", System.Data.DataViewRowState.CurrentRows)
         For Each L In _Locations
             lbLocation3.Items.Add(L.Name)
         Next
         _Locations.DeactivateFilter()
 
-        _Locations.ActivateFilter("Type = " & LocationType.enuLoc4, "Name ASC", System.Data.DataViewRowState.CurrentRows)
+        _Locations.ActivateFilter("Type = " & libLockdown.Location.LocationType.Location4, "Name ASC", System.Data.DataViewRowState.CurrentRows)
         For Each L In _Locations
             lbLocation4.Items.Add(L.Name)
         Next
@@ -108,28 +108,28 @@ Public Class frmLocationEdit
             For Each Item In lbLocation1.Items
                 _Location = _Locations.NewLocation
                 _Location.Name = Item
-                _Location.Type = LocationType.enuLoc1
+                _Location.Type = libLockdown.Location.LocationType.Location1
                 _Location.DBNew(Nothing)
             Next
 
             For Each Item In lbLocation2.Items
                 _Location = _Locations.NewLocation
                 _Location.Name = Item
-                _Location.Type = LocationType.enuLoc2
+                _Location.Type = libLockdown.Location.LocationType.Location2
                 _Location.DBNew(Nothing)
             Next
 
             For Each Item In lbLocation3.Items
                 _Location = _Locations.NewLocation
                 _Location.Name = Item
-                _Location.Type = LocationType.enuLoc3
+                _Location.Type = libLockdown.Location.LocationType.Location3
                 _Location.DBNew(Nothing)
             Next
 
             For Each Item In lbLocation4.Items
                 _Location = _Locations.NewLocation
                 _Location.Name = Item
-                _Location.Type = LocationType.enuLoc4
+                _Location.Type = libLockdown.Location.LocationType.Location4
                 _Location.DBNew(Nothing)
             Next
 

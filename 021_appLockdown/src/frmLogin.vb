@@ -121,7 +121,7 @@ Partial Public Class frmLogin
                 Dim User_list As New UserList
                 ' An unknown username is never treated as locked out, so it reaches AttemptLogin
                 ' and fails there.
-                User_list.DBFind(True, UserList.DBFindEnum.FindByUsername, txtUsername.Text)
+                User_list.DBFind(True, UserList.DBFindEnum.ByUserName, txtUsername.Text)
 
                 If User_list.Count > 0 Then
                     Dim User As User = User_list.Item(0)

@@ -101,7 +101,7 @@ Public Class frmMassCredit
 
             ' Bring in the invoice detail to credit
             Dim objInvoice As Invoice = _Invoices.Find(iInvoice)
-            lstDetails.DBFind(True, InvoiceDetailList.DBFindEnum.FindByInvoiceID, iInvoice)
+            lstDetails.DBFind(True, InvoiceDetailList.DBFindEnum.ByInvoiceID, iInvoice)
             ' PostingID is tested as a truth value, so zero means no posting. The check below also
             ' needs a nonzero PostingID, so invoices without a posting never match each other.
             If objInvoice.PostingID Then
@@ -112,7 +112,7 @@ Public Class frmMassCredit
                         ' The default button is Cancel. Any answer but Yes skips only this
                         ' invoice, and the remaining posting invoices are still asked about.
                         If MessageBox.Show("Invoice with Reference " & v_objInvoice.Reference & " is included in this posting.  Do you want to include this invoice in the credit?", "", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3) = Windows.Forms.DialogResult.Yes Then
-                            lstDetails.DBFind(False, InvoiceDetailList.DBFindEnum.FindByInvoiceID, v_objInvoice.InvoiceID)
+                            lstDetails.DBFind(False, InvoiceDetailList.DBFindEnum.ByInvoiceID, v_objInvoice.InvoiceID)
                         End If
                     End If
                 Next
@@ -233,7 +233,7 @@ Public Class frmMassCredit
                     For Each objItem In cmbProducts.Items
                         If nmProduct.Text.Trim <> "" Then
                             ' The product box holds an order code, not a ProductID.
-                            Dim objProduct As Product = Globals.GlobalSettings.AllProducts.Find(ProductList.FindEnum.FindByOrderCode, nmProduct.Text.Trim)
+                            Dim objProduct As Product = Globals.GlobalSettings.AllProducts.Find(ProductList.FindEnum.ByOrderCode, nmProduct.Text.Trim)
                             If Not objProduct Is Nothing Then
                                 If objItem.DataValue = objProduct.ProductID Then
                                     cmbProducts.SelectedItem = objItem
@@ -368,7 +368,7 @@ Public Class frmMassCredit
             _SelectionUpdating = True
             Try
                 If Not cmbProducts.SelectedItem Is Nothing Then
-                    Dim objProduct As Product = Globals.GlobalSettings.AllProducts.Find(ProductList.FindEnum.FindByProductID, cmbProducts.SelectedItem.DataValue)
+                    Dim objProduct As Product = Globals.GlobalSettings.AllProducts.Find(ProductList.FindEnum.ByProductID, cmbProducts.SelectedItem.DataValue)
                     If Not objProduct Is Nothing Then
                         nmProduct.Text = objProduct.OrderCode
                         ' Pushes the chosen product's order code into the product box.

@@ -59,7 +59,7 @@ Public Class frmMassStock
             Dim ExportedList As New List(Of Integer)
 
             'Change all product price InStock property for this product
-            PriceListList.DBFind(ProductPriceList.DBFindEnum.ProductID, _Product.ProductID)
+            PriceListList.DBFind(ProductPriceList.DBFindEnum.ByProductID, _Product.ProductID)
             ' There is no rollback: if a save or export throws, price lists handled earlier stay
             ' changed and exported, and the form stays open.
             For Each PriceList In PriceListList
@@ -69,9 +69,9 @@ Public Class frmMassStock
                 PriceList.DBUpdate(Nothing)
 
                 'Export Defaults to all customers on this pricelist
-                CustList.DBFind(CustomerDetailList.DBFindEnum.PriceListID, PriceList.PriceListID)
+                CustList.DBFind(CustomerDetailList.DBFindEnum.ByPriceListID, PriceList.PriceListID)
                 For Each Cust In CustList
-                    EntityList.DBFind(True, FinancialEntityList.DBFindEnum.FinancialEntityID, Cust.EntityID)
+                    EntityList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Cust.EntityID)
                     ' Customers with no matching financial entity are skipped without notice.
                     If EntityList.Count > 0 Then
                         Entity = EntityList(0)
@@ -85,7 +85,7 @@ Public Class frmMassStock
                 'Export VendorProducts common products to all customers on this pricelist
                 CustList.DBFind(CustomerDetailList.DBFindEnum.VendorPriceList, PriceList.PriceListID)
                 For Each Cust In CustList
-                    EntityList.DBFind(True, FinancialEntityList.DBFindEnum.FinancialEntityID, Cust.EntityID)
+                    EntityList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Cust.EntityID)
                     If EntityList.Count > 0 Then
                         Entity = EntityList(0)
                         Entity.ExportCustomerVendorProducts()
@@ -102,7 +102,7 @@ Public Class frmMassStock
                     If (From id As Integer In ExportedList
                         Where id = Machine.CustomerID).Count = 0 Then
 
-                        EntityList.DBFind(True, FinancialEntityList.DBFindEnum.FinancialEntityID, Machine.CustomerID)
+                        EntityList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Machine.CustomerID)
                         If EntityList.Count > 0 Then
                             Entity = EntityList(0)
                             Entity.ExportCustomerVendingMachines()
@@ -132,7 +132,7 @@ Public Class frmMassStock
             Dim ExportedList As New List(Of Integer)
 
             'Change all product price InStock property for this product
-            PriceListList.DBFind(ProductPriceList.DBFindEnum.ProductID, _Product.ProductID)
+            PriceListList.DBFind(ProductPriceList.DBFindEnum.ByProductID, _Product.ProductID)
             For Each PriceList In PriceListList
                 ' This handler matches cmdInStock_Click except for this value, so changes must be
                 ' made in both.
@@ -140,9 +140,9 @@ Public Class frmMassStock
                 PriceList.DBUpdate(Nothing)
 
                 'Export Defaults to all customers on this pricelist
-                CustList.DBFind(CustomerDetailList.DBFindEnum.PriceListID, PriceList.PriceListID)
+                CustList.DBFind(CustomerDetailList.DBFindEnum.ByPriceListID, PriceList.PriceListID)
                 For Each Cust In CustList
-                    EntityList.DBFind(True, FinancialEntityList.DBFindEnum.FinancialEntityID, Cust.EntityID)
+                    EntityList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Cust.EntityID)
                     If EntityList.Count > 0 Then
                         Entity = EntityList(0)
                         Entity.ExportCustomerPriceList()
@@ -155,7 +155,7 @@ Public Class frmMassStock
                 'Export VendorProducts common products to all customers on this pricelist
                 CustList.DBFind(CustomerDetailList.DBFindEnum.VendorPriceList, PriceList.PriceListID)
                 For Each Cust In CustList
-                    EntityList.DBFind(True, FinancialEntityList.DBFindEnum.FinancialEntityID, Cust.EntityID)
+                    EntityList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Cust.EntityID)
                     If EntityList.Count > 0 Then
                         Entity = EntityList(0)
                         Entity.ExportCustomerVendorProducts()
@@ -170,7 +170,7 @@ Public Class frmMassStock
                     If (From id As Integer In ExportedList
                         Where id = Machine.CustomerID).Count = 0 Then
 
-                        EntityList.DBFind(True, FinancialEntityList.DBFindEnum.FinancialEntityID, Machine.CustomerID)
+                        EntityList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Machine.CustomerID)
                         If EntityList.Count > 0 Then
                             Entity = EntityList(0)
                             Entity.ExportCustomerVendingMachines()

@@ -56,7 +56,7 @@ Public Class frmMultipleBondCancel
             ddi = New Infragistics.Win.ValueListItem
 
             ddi.DisplayText = "Cancel"
-            ddi.DataValue = TransactionDetail.BondStatuses.Canceled
+            ddi.DataValue = TransactionDetail.BondStatuses.Cancelled
             cmbCancelReason.Items.Add(ddi)
 
             ddi = New Infragistics.Win.ValueListItem

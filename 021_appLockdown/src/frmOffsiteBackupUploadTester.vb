@@ -96,7 +96,7 @@ Public Class frmOffsiteBackupUploadTester
             ' Items waiting for compression are processed first, then those marked ready for
             ' backup. One Try wraps both passes, so the first failure skips every remaining item
             ' in both.
-            oAutoBackupList.DBFind(True, AutoOffsiteBackupList.DBFindEnum.BackupStatus, AutoOffsiteBackup.BackupStatuses.ReadyForCompression)
+            oAutoBackupList.DBFind(True, AutoOffsiteBackupList.DBFindEnum.ByBackupStatus, AutoOffsiteBackup.BackupStatuses.ReadyForCompression)
             For Each oAutoBackup In oAutoBackupList
                 ' The ID is recorded before the call, so the log names the item that failed. It
                 ' stays 0 if the lookup itself fails.
@@ -104,7 +104,7 @@ Public Class frmOffsiteBackupUploadTester
                 oAutoBackup.CompressToZip()
             Next
 
-            oAutoBackupList.DBFind(True, AutoOffsiteBackupList.DBFindEnum.BackupStatus, AutoOffsiteBackup.BackupStatuses.ReadyForBackup)
+            oAutoBackupList.DBFind(True, AutoOffsiteBackupList.DBFindEnum.ByBackupStatus, AutoOffsiteBackup.BackupStatuses.ReadyForBackup)
             For Each oAutoBackup In oAutoBackupList
                 nBackupID = oAutoBackup.AutoOffsiteBackupID
                 oAutoBackup.CompressToZip()
@@ -138,14 +138,14 @@ Public Class frmOffsiteBackupUploadTester
             oAutoBackupList = New AutoOffsiteBackupList
 
             ''select all backup files flagged for upload
-            oAutoBackupList.DBFind(True, AutoOffsiteBackupList.DBFindEnum.BackupStatus, AutoOffsiteBackup.BackupStatuses.ReadyforUpload)
+            oAutoBackupList.DBFind(True, AutoOffsiteBackupList.DBFindEnum.ByBackupStatus, AutoOffsiteBackup.BackupStatuses.ReadyToUpload)
             For Each oAutoBackup In oAutoBackupList
                 nBackupID = oAutoBackup.AutoOffsiteBackupID
                 'send backup over WAN
                 oAutoBackup.UploadBackupFile()
             Next
 
-            oAutoBackupList.DBFind(True, AutoOffsiteBackupList.DBFindEnum.BackupStatus, AutoOffsiteBackup.BackupStatuses.Compressed)
+            oAutoBackupList.DBFind(True, AutoOffsiteBackupList.DBFindEnum.ByBackupStatus, AutoOffsiteBackup.BackupStatuses.Compressed)
             For Each oAutoBackup In oAutoBackupList
                 nBackupID = oAutoBackup.AutoOffsiteBackupID
                 'send backup over WAN

@@ -18,7 +18,7 @@ Public Class frmOptionHistory
     Private Sub frmOptionHistory_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Station and user lists must load before the loop resolves names from them.
         _Stations.DBFind(StationList.DBFindEnum.All, 0)
-        _Users.DBFind(True, UserList.DBFindEnum.All, 0)
+        _Users.DBFind(True, UserList.DBFindEnum.AllUsers, 0)
 
         Dim S As New clDatabase.RegistryHistoryDataAccess(Globals.GlobalSettings.Database)
         gridHistory.DisplayLayout.AutoFitStyle = Infragistics.Win.UltraWinGrid.AutoFitStyle.ResizeAllColumns
@@ -45,7 +45,7 @@ Public Class frmOptionHistory
                     Case Registry.Priority.Global
                         L.PrioritySpecific = "Global"
                     Case Registry.Priority.Facility
-                        L.PrioritySpecific = Globals.GlobalSettings.Facilities.Find(FacilityList.FindEnum.FacilityID, L.ID).Name
+                        L.PrioritySpecific = Globals.GlobalSettings.Facilities.Find(FacilityList.FindEnum.ByFacilityID, L.ID).Name
                     Case Registry.Priority.Station
                         L.PrioritySpecific = _Stations.Find(StationList.FindEnum.StationID, L.ID).Name
                     Case Registry.Priority.User

@@ -72,7 +72,7 @@ Public Class frmPasswordEdit
         ' is zero.
         If Not Globals.GlobalSettings.CurrentUser.Web2FA AndAlso Not Globals.GlobalSettings.CurrentUser.IsInternal AndAlso Globals.GlobalSettings.UserOptions.PasswordRequireDifferentThanPrevious AndAlso Globals.GlobalSettings.UserOptions.PasswordRequireDifferentThanPreviousAmount > 0 Then
             Dim UserPasswordHistories As New PasswordHistoryList
-            UserPasswordHistories.DBFind(True, PasswordHistoryList.DBFindEnum.UserID, Globals.GlobalSettings.CurrentUser.UserID, Globals.GlobalSettings.UserOptions.PasswordRequireDifferentThanPreviousAmount)
+            UserPasswordHistories.DBFind(True, PasswordHistoryList.DBFindEnum.ByUserID, Globals.GlobalSettings.CurrentUser.UserID, Globals.GlobalSettings.UserOptions.PasswordRequireDifferentThanPreviousAmount)
 
             ' The new password is trimmed and upper-cased before comparing, so reuse differing
             ' only in case or surrounding spaces is still caught.
@@ -90,7 +90,7 @@ Public Class frmPasswordEdit
         End If
 
         Dim ds As New UserList
-        ds.DBFind(UserList.DBFindEnum.UserID, Globals.GlobalSettings.CurrentUser.UserID)
+        ds.DBFind(UserList.DBFindEnum.ByUserID, Globals.GlobalSettings.CurrentUser.UserID)
         If ds.Count > 0 Then
             With ds(0)
                 If .IsPasswordMatch(txtCurrentPassword.Text.Trim.ToUpper) Then

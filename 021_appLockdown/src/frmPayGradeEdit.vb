@@ -264,10 +264,10 @@ Public Class frmPayGradeEdit
 
         cnt = cnt + 1
         vli2 = New Infragistics.Win.ValueListItem
-        vli2.DataValue = JobPayGrade.PayTypes.MonthsAssinged
+        vli2.DataValue = JobPayGrade.PayTypes.MonthsAssigned
         vli2.DisplayText = "By Months Assigned"
         Me.cmbPayType.Items.Add(vli2)
-        If Not _JobPayGrade Is Nothing AndAlso _JobPayGrade.PayType = JobPayGrade.PayTypes.MonthsAssinged Then
+        If Not _JobPayGrade Is Nothing AndAlso _JobPayGrade.PayType = JobPayGrade.PayTypes.MonthsAssigned Then
             Me.cmbPayType.SelectedIndex = cnt
         End If
 

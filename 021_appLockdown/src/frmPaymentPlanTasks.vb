@@ -96,7 +96,7 @@ Public Class frmPaymentPlanTasks
         If _FilterMode = PlanFilter.Current Then
             _PaymentPlans.DBFind(True, libLockdown.PaymentPlanList.DBFindEnum.EntityIDOrderByIDDESC, _Resident.EntityID)
         ElseIf _FilterMode = PlanFilter.All Then
-            _PaymentPlans.DBFind(True, libLockdown.PaymentPlanList.DBFindEnum.EntityID, _Resident.EntityID)
+            _PaymentPlans.DBFind(True, libLockdown.PaymentPlanList.DBFindEnum.ByEntityID, _Resident.EntityID)
         End If
         ' Both queries are re-sorted by ascending PaymentPlanID, so list order follows plan
         ' number.
@@ -105,7 +105,7 @@ Public Class frmPaymentPlanTasks
         ' afterwards.
         If _FilterMode = PlanFilter.Current AndAlso _PaymentPlans.Count = 0 Then
             _FilterMode = PlanFilter.All
-            _PaymentPlans.DBFind(True, libLockdown.PaymentPlanList.DBFindEnum.EntityID, _Resident.EntityID)
+            _PaymentPlans.DBFind(True, libLockdown.PaymentPlanList.DBFindEnum.ByEntityID, _Resident.EntityID)
         End If
 
         ' Refreshed on every reload because reactivate, deactivate, new and edit can change which
@@ -247,10 +247,10 @@ Public Class frmPaymentPlanTasks
                 Dim m As New libLockdown.ContactList
                 Dim employr As libLockdown.Contact
 
-                r.DBFind(libLockdown.ContactList.DBFindEnum.ContactID, _SelectedPlan.InmateContactID)
+                r.DBFind(libLockdown.ContactList.DBFindEnum.ByID, _SelectedPlan.InmateContactID)
                 ' Item(0) requires both contact lookups to return at least one row.
                 imate = r.Item(0)
-                m.DBFind(libLockdown.ContactList.DBFindEnum.ContactID, _SelectedPlan.EmployerContactID)
+                m.DBFind(libLockdown.ContactList.DBFindEnum.ByID, _SelectedPlan.EmployerContactID)
                 employr = m.Item(0)
 
                 RunPaymentAgreementReport(modPrinting.ViewPrintEnum.Print, _Resident, imate, employr, _SelectedPlan)
@@ -269,16 +269,16 @@ Public Class frmPaymentPlanTasks
             Dim Employer As libLockdown.Contact
             Dim rR As New libLockdown.ContactList
             Dim agreemntConnct As libLockdown.Contact
-            rI.DBFind(libLockdown.ContactList.DBFindEnum.ContactID, _SelectedPlan.InmateContactID)
+            rI.DBFind(libLockdown.ContactList.DBFindEnum.ByID, _SelectedPlan.InmateContactID)
             ' Missing inmate or employer contacts are passed on as Nothing.
             If rI.Count > 0 Then Imate = rI.Item(0)
-            rE.DBFind(libLockdown.ContactList.DBFindEnum.ContactID, _SelectedPlan.EmployerContactID)
+            rE.DBFind(libLockdown.ContactList.DBFindEnum.ByID, _SelectedPlan.EmployerContactID)
             If rE.Count > 0 Then Employer = rE.Item(0)
 
             ' The agreement contact is looked up only when the RTF agreement option is on.
             ' Otherwise the report gets Nothing and the trailing True.
             If libLockdown.Globals.GlobalSettings.UserOptions.PaymentPlanRTFAgreementForm("") Then
-                rR.DBFind(libLockdown.ContactList.DBFindEnum.EntityIDContactType, _Resident.EntityID, libLockdown.Contact.ContactType.PaymentPlanAgreement)
+                rR.DBFind(libLockdown.ContactList.DBFindEnum.ByEntityIDAndType, _Resident.EntityID, libLockdown.Contact.ContactType.PaymentPlanAgreement)
                 If rR.Count > 0 Then agreemntConnct = rR.Item(0)
             End If
 

@@ -247,7 +247,7 @@ Public Class frmPayrollPayEntry
             PayrollDetails.DBFindByPayrollDates(True, PayrollDetailList.DBFindEnum.ByPayPeriod, 0, PreviousMonthStartDate, PreviousMonthEndDate)
             ' Loads the transactions behind those details so SelectionChanged can skip voided ones
             ' and match them by JobAssignmentID.
-            PreviousPayrolls.DBFind(True, TransactionList.DBFindEnum.ByMultipleTransactionIDs, PayrollDetails.BuildTransactionIDList)
+            PreviousPayrolls.DBFind(True, TransactionList.DBFindEnum.TransactionIDInList, PayrollDetails.BuildTransactionIDList)
             PayrollDetails.ActivateFilter(, "PayPeriodEndDate DESC, PayPeriodStartDate DESC")
 
         End If
@@ -521,7 +521,7 @@ Public Class frmPayrollPayEntry
         If result = Windows.Forms.DialogResult.OK Then
             ' The list is reloaded for the period after a change. Under Unpaid, the default unpaid
             ' days are reapplied to the reloaded list.
-            Me._JobAssignments.DBFind(True, JobAssignmentsList.DBFindEnum.AllActiveInFacility, 0, Globals.GlobalSettings.CurrentFacility.FacilityID, Me.PayPeriodStart, Me.PayPeriodEnd, False)
+            Me._JobAssignments.DBFind(True, JobAssignmentsList.DBFindEnum.AllActiveByFacilityID, 0, Globals.GlobalSettings.CurrentFacility.FacilityID, Me.PayPeriodStart, Me.PayPeriodEnd, False)
             If Globals.GlobalSettings.UserOptions.PayrollMethod() = Transaction.PayrollType.Unpaid Then
                 Me._JobAssignments.AssignDefaultUnpaidDays(Me.PayPeriodStart, PayPeriodEnd)
 
@@ -560,7 +560,7 @@ Public Class frmPayrollPayEntry
             jaid.DBUpdate()
 
 
-            Me._JobAssignments.DBFind(True, JobAssignmentsList.DBFindEnum.AllActiveInFacility, 0, Globals.GlobalSettings.CurrentFacility.FacilityID, Me.PayPeriodStart, Me.PayPeriodEnd, False)
+            Me._JobAssignments.DBFind(True, JobAssignmentsList.DBFindEnum.AllActiveByFacilityID, 0, Globals.GlobalSettings.CurrentFacility.FacilityID, Me.PayPeriodStart, Me.PayPeriodEnd, False)
             If Globals.GlobalSettings.UserOptions.PayrollMethod() = Transaction.PayrollType.Unpaid Then
                 Me._JobAssignments.AssignDefaultUnpaidDays(Me.PayPeriodStart, Me.PayPeriodEnd)
             End If

@@ -171,7 +171,7 @@ Public Class frmPhoneCardSelection
         If cmbPhoneCards.SelectedItem IsNot Nothing Then
             _TempPropertyList.DBFind(False, ResidentPropertyList.DBFindEnum.ResidentPropertyID, cmbPhoneCards.SelectedItem.DataValue, 0, 0)
         ElseIf nmPhoneCard.Text <> "" Then
-            _TempPropertyList.DBFind(False, ResidentPropertyList.DBFindEnum.ItemNumber, nmPhoneCard.Text.Trim, 0, 0)
+            _TempPropertyList.DBFind(False, ResidentPropertyList.DBFindEnum.ByItemNumber, nmPhoneCard.Text.Trim, 0, 0)
         End If
 
         ' An unchanged count means the lookup added nothing. This includes pressing Add with no
@@ -195,7 +195,7 @@ Public Class frmPhoneCardSelection
         Dim fe As FinancialEntity
         Dim fel As New FinancialEntityList
 
-        fel.DBFind(True, FinancialEntityList.DBFindEnum.IsActive, FinancialEntity.EntityGroupEnum.Warehouse, True)
+        fel.DBFind(True, FinancialEntityList.DBFindEnum.AllActive, FinancialEntity.EntityGroupEnum.Warehouse, True)
         For Each fe In fel
             If fe.IsActive = True Then
                 ValueItem = New Infragistics.Win.ValueListItem

@@ -260,29 +260,29 @@ Public Class frmPlanAgreement
         ' monthly payment and becomes InitialDebtAmount.
         nmDebtAmount.Value = _DebtTotal
 
-        _ResidentContacts.DBFind(ContactList.DBFindEnum.EntityID, _Resident.EntityID, Contact.ContactType.Inmate)
+        _ResidentContacts.DBFind(ContactList.DBFindEnum.ByEntityID, _Resident.EntityID, Contact.ContactType.Inmate)
         ' The resident list holds both Inmate and Address contacts of the entity. Each call here
         ' that adds to a list already filled passes False first.
-        _ResidentContacts.DBFind(False, ContactList.DBFindEnum.EntityID, _Resident.EntityID, Contact.ContactType.Address)
+        _ResidentContacts.DBFind(False, ContactList.DBFindEnum.ByEntityID, _Resident.EntityID, Contact.ContactType.Address)
 
         'verify that the resident contact id and entity id match
         'and if not add the contact id to the list to display.
         If _ResidentContacts.Count = 0 AndAlso Not _PaymentPlan Is Nothing Then
-            _ResidentContacts.DBFind(ContactList.DBFindEnum.ContactID, _PaymentPlan.InmateContactID)
+            _ResidentContacts.DBFind(ContactList.DBFindEnum.ByID, _PaymentPlan.InmateContactID)
         ElseIf Not _PaymentPlan Is Nothing Then
             objContact = _ResidentContacts.Find(_PaymentPlan.InmateContactID)  'look locally before going to the DB
-            If objContact Is Nothing Then _ResidentContacts.DBFind(False, ContactList.DBFindEnum.ContactID, _PaymentPlan.InmateContactID)
+            If objContact Is Nothing Then _ResidentContacts.DBFind(False, ContactList.DBFindEnum.ByID, _PaymentPlan.InmateContactID)
         End If
 
-        _EmployerContacts.DBFind(ContactList.DBFindEnum.EntityID, _Resident.EntityID, Contact.ContactType.Employer)
+        _EmployerContacts.DBFind(ContactList.DBFindEnum.ByEntityID, _Resident.EntityID, Contact.ContactType.ResidentEmployer)
 
         'verify that the employer contact id and entity id match
         'and if not add the contact id to the list to display.
         If _EmployerContacts.Count = 0 AndAlso Not _PaymentPlan Is Nothing Then
-            _EmployerContacts.DBFind(ContactList.DBFindEnum.ContactID, _PaymentPlan.EmployerContactID)
+            _EmployerContacts.DBFind(ContactList.DBFindEnum.ByID, _PaymentPlan.EmployerContactID)
         ElseIf Not _PaymentPlan Is Nothing Then
             objContact = _EmployerContacts.Find(_PaymentPlan.EmployerContactID)  'look locally before going to the DB
-            If objContact Is Nothing Then _EmployerContacts.DBFind(False, ContactList.DBFindEnum.ContactID, _PaymentPlan.EmployerContactID)
+            If objContact Is Nothing Then _EmployerContacts.DBFind(False, ContactList.DBFindEnum.ByID, _PaymentPlan.EmployerContactID)
         End If
 
 
@@ -350,8 +350,8 @@ Public Class frmPlanAgreement
         objResult = frm.ShowDialog(Me)
 
         If objResult = Windows.Forms.DialogResult.OK Then
-            _ResidentContacts.DBFind(ContactList.DBFindEnum.EntityID, _Resident.EntityID, Contact.ContactType.Inmate)
-            _ResidentContacts.DBFind(False, ContactList.DBFindEnum.EntityID, _Resident.EntityID, Contact.ContactType.Address)
+            _ResidentContacts.DBFind(ContactList.DBFindEnum.ByEntityID, _Resident.EntityID, Contact.ContactType.Inmate)
+            _ResidentContacts.DBFind(False, ContactList.DBFindEnum.ByEntityID, _Resident.EntityID, Contact.ContactType.Address)
             _ResidentContact = _ResidentContacts.Find(intTempID)
             LoadResidentContactsCombo(_ResidentContact.ContactID)
         End If
@@ -381,8 +381,8 @@ Public Class frmPlanAgreement
         objResult = frm.ShowDialog(Me)
 
         If objResult = Windows.Forms.DialogResult.OK Then
-            _ResidentContacts.DBFind(ContactList.DBFindEnum.EntityID, _Resident.EntityID, Contact.ContactType.Inmate)
-            _ResidentContacts.DBFind(False, ContactList.DBFindEnum.EntityID, _Resident.EntityID, Contact.ContactType.Address)
+            _ResidentContacts.DBFind(ContactList.DBFindEnum.ByEntityID, _Resident.EntityID, Contact.ContactType.Inmate)
+            _ResidentContacts.DBFind(False, ContactList.DBFindEnum.ByEntityID, _Resident.EntityID, Contact.ContactType.Address)
             ' Sorting by ContactID descending makes Item(0) the highest ID. That row is taken as
             ' the contact just saved. The filter is removed before the list is enumerated below.
             _ResidentContacts.ActivateFilter("", "ContactID DESC", DataViewRowState.CurrentRows)
@@ -421,7 +421,7 @@ Public Class frmPlanAgreement
         objResult = frm.ShowDialog(Me)
 
         If objResult = Windows.Forms.DialogResult.OK Then
-            _EmployerContacts.DBFind(ContactList.DBFindEnum.EntityID, _Resident.EntityID, Contact.ContactType.Employer)
+            _EmployerContacts.DBFind(ContactList.DBFindEnum.ByEntityID, _Resident.EntityID, Contact.ContactType.ResidentEmployer)
             _EmployerContact = _EmployerContacts.Find(intTempID)  'look locally before going to the DB
             LoadEmployerContactsCombo(_EmployerContact.ContactID)
         End If
@@ -435,7 +435,7 @@ Public Class frmPlanAgreement
         'create a new contact for the resident
         With objNewcontact
             .EntityID = _Resident.EntityID
-            .Type = Contact.ContactType.Employer
+            .Type = Contact.ContactType.ResidentEmployer
         End With
 
         Dim frm As New frmShortContactEdit
@@ -447,7 +447,7 @@ Public Class frmPlanAgreement
         objResult = frm.ShowDialog(Me)
 
         If objResult = Windows.Forms.DialogResult.OK Then
-            _EmployerContacts.DBFind(ContactList.DBFindEnum.EntityID, _Resident.EntityID, Contact.ContactType.Employer)
+            _EmployerContacts.DBFind(ContactList.DBFindEnum.ByEntityID, _Resident.EntityID, Contact.ContactType.ResidentEmployer)
             _EmployerContacts.ActivateFilter("", "ContactID DESC", DataViewRowState.CurrentRows)
             _EmployerContact = _EmployerContacts.Item(0)
             _EmployerContacts.DeactivateFilter()
@@ -585,7 +585,7 @@ Public Class frmPlanAgreement
                 ' and the resident has at least one Address contact. The first such contact is
                 ' used.
                 If GlobalSettings.UserOptions.PaymentPlanRTFAgreementForm Then
-                    col.DBFind(ContactList.DBFindEnum.EntityID, _Resident.EntityID, Contact.ContactType.Address)
+                    col.DBFind(ContactList.DBFindEnum.ByEntityID, _Resident.EntityID, Contact.ContactType.Address)
 
                     If col.Count > 0 Then
                         objAccountInfo = col.Item(0)
@@ -632,7 +632,7 @@ Public Class frmPlanAgreement
         'There is not an existing plan, so this is a new plan.
         'Therefore, make sure there are no current active plans.
         'if there are, look at cancelling them.
-        colPaymentPlans.DBFind(True, PaymentPlanList.DBFindEnum.EntityID, _Resident.EntityID)
+        colPaymentPlans.DBFind(True, PaymentPlanList.DBFindEnum.ByEntityID, _Resident.EntityID)
 
         If colPaymentPlans.Count > 0 Then
             'plans are active so ask if they want to cancel them out
@@ -693,7 +693,7 @@ Public Class frmPlanAgreement
             'The current plan is not active, so make sure there are no other active plans.
             'if there are, look at cancelling them.
             Dim colPaymentPlans As New PaymentPlanList, plans As New PaymentPlanList
-            colPaymentPlans.DBFind(True, PaymentPlanList.DBFindEnum.EntityID, _Resident.EntityID)
+            colPaymentPlans.DBFind(True, PaymentPlanList.DBFindEnum.ByEntityID, _Resident.EntityID)
 
             ' Deactivation below runs over plans, which this call fills from the result of the
             ' same query. The outer loop keeps reading colPaymentPlans.

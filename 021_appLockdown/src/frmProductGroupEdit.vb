@@ -15,7 +15,7 @@ Public Class frmProductGroupEdit
     End Sub
 
     Public Sub Start()
-        _ProductGroups.DBFind(ProductGroupList.DBFindEnum.FindAll, "0")
+        _ProductGroups.DBFind(ProductGroupList.DBFindEnum.All, "0")
         DisplayProductGroups()
     End Sub
 
@@ -82,8 +82,8 @@ Public Class frmProductGroupEdit
             ' first group sets it again.
             _ProductGroup = Nothing
 
-            _ProductGroups.DBFind(ProductGroupList.DBFindEnum.FindAll, "0")
-            Globals.GlobalSettings.SiteProductGroups.DBFind(ProductGroupList.DBFindEnum.FindAll, "0")
+            _ProductGroups.DBFind(ProductGroupList.DBFindEnum.All, "0")
+            Globals.GlobalSettings.SiteProductGroups.DBFind(ProductGroupList.DBFindEnum.All, "0")
 
             If redo Then
                 'Force all items to be put into new group
@@ -91,7 +91,7 @@ Public Class frmProductGroupEdit
                 Dim prod As Product
                 ' Each product is saved separately, so if one save fails, products already saved
                 ' keep their new group. The error goes to GenericTryAgainError.
-                prods.DBFind(True, ProductList.DBFindEnum.FindAll, 0)
+                prods.DBFind(True, ProductList.DBFindEnum.All, 0)
                 For Each prod In prods
                     prod.AssignGroupCode("0")
                     prod.DBUpdate(Nothing)

@@ -80,7 +80,7 @@ Public Class frmPropertyGroupEdit
 
         ' Groups are matched by trimmed name, so saving a name that already exists updates that
         ' group rather than adding a second one.
-        _PropertyGroupList.DBFind(PropertyGroupList.DBFindEnum.GroupName, 0)
+        _PropertyGroupList.DBFind(PropertyGroupList.DBFindEnum.ByGroupName, 0)
 
         PG = _PropertyGroupList.Find(txtItemDescription.Text.Trim)
 

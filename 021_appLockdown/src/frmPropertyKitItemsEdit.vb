@@ -42,10 +42,10 @@ Public Class frmPropertyKitItemsEdit
     Private Sub frmPropertyKitItemsEdit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Kit must be set before the form is shown; its ID is read here.
-        _DisplayPropertyKitItems.DBFind(True, PropertyKitItemList.DBFindEnum.PropertyKitID, _PropertyKit.PropertyKitID)
+        _DisplayPropertyKitItems.DBFind(True, PropertyKitItemList.DBFindEnum.ByPropertyKitID, _PropertyKit.PropertyKitID)
         _Groups.DBFind(PropertyGroupList.DBFindEnum.All, 0)
-        _InventoryEntities.DBFind(True, FinancialEntityList.DBFindEnum.AllByEntityGroup, FinancialEntity.EntityGroupEnum.Property, True)
-        _Vendors.DBFind(True, FinancialEntityList.DBFindEnum.AllByEntityGroup, FinancialEntity.EntityGroupEnum.Vendor)
+        _InventoryEntities.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Property, True)
+        _Vendors.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Vendor)
 
         ' Amount and quantity stay disabled until a group is chosen.
         Me.nmAmount.Enabled = False
@@ -162,7 +162,7 @@ Public Class frmPropertyKitItemsEdit
             ' Each removed ID is reloaded by itself and marked inactive rather than deleted, so
             ' the row stays in the database and is hidden by the active filter.
             For i As Integer = 0 To _DeletedItems.Count - 1
-                deactivatedItems.DBFind(True, libLockdown.PropertyKitItemList.DBFindEnum.PropertyKitItemID, _DeletedItems(i))
+                deactivatedItems.DBFind(True, libLockdown.PropertyKitItemList.DBFindEnum.ByPropertyKitItemID, _DeletedItems(i))
                 With deactivatedItems(0)
                     .IsActive = False
                     .DBUpdate(Nothing)

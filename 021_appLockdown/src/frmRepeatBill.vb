@@ -57,7 +57,7 @@ Public Class frmRepeatBill
             Me.nmAmount.Value = _RepeatBill.Amount
             Me.txtComment.Text = _RepeatBill.Comment
 
-            If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.IsAdministrator) Then
+            If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.IsAdmin) Then
                 Me.lblVisibleToLabel.Visible = True
                 Me.cmdSave.Enabled = True
                 Me.cmdDelete.Enabled = True
@@ -87,7 +87,7 @@ Public Class frmRepeatBill
             End If
 
             ' _Users must be loaded before LoadUserCombo reads it.
-            _Users.DBFind(UserList.DBFindEnum.IsActive, 0)
+            _Users.DBFind(UserList.DBFindEnum.AllActiveUsers, 0)
             LoadUserCombo()
         End If
     End Sub
@@ -116,7 +116,7 @@ Public Class frmRepeatBill
             _RepeatBill.Amount = CInt(Me.nmAmount.Value)
             _RepeatBill.Comment = Me.txtComment.Text
 
-            If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.IsAdministrator) Then
+            If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.IsAdmin) Then
                 If Me.optVisibility.CheckedIndex = 0 Then
                     _RepeatBill.UserID = 0
                 ElseIf Me.optVisibility.CheckedIndex = 2 Then

@@ -156,7 +156,7 @@ Public Class frmRepeatBillCombo
                             If Not Restriction Is Nothing Then
                                 If Restriction.Count > 0 Then
                                     RestrictionAssignmentList.DBFind(libLockdown.RestrictionAssignmentList.DBFindEnum.RestrictionID, Restriction(0).RestrictionID)
-                                    RestrictionRuleList.DBFind(True, libLockdown.RestrictionRuleList.DBFindEnum.RestrictionID, Restriction(0).RestrictionID)
+                                    RestrictionRuleList.DBFind(True, libLockdown.RestrictionRuleList.DBFindEnum.ByRestrictionID, Restriction(0).RestrictionID)
 
                                     If Not RestrictionAssignmentList Is Nothing Then
                                         If Not RestrictionRuleList Is Nothing Then
@@ -254,7 +254,7 @@ Public Class frmRepeatBillCombo
 
     End Sub
     Public Function LoadRepeatBills(Optional ByVal ProductID As Integer = 0)
-        RepeatBills.DBFind(libLockdown.SavedTransactionList.DBFindEnum.UserID, libLockdown.Globals.GlobalSettings.CurrentUser.UserID)
+        RepeatBills.DBFind(libLockdown.SavedTransactionList.DBFindEnum.ByUserID, libLockdown.Globals.GlobalSettings.CurrentUser.UserID)
         RepeatBills.ActivateFilter("", "Name ASC", DataViewRowState.CurrentRows)
         BindGrid()
     End Function

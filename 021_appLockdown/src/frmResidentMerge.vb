@@ -37,8 +37,8 @@ Public Class frmResidentMerge
 
             MsgBox("Please select a target account first.", MsgBoxStyle.Exclamation)
 
-        ElseIf _StartAccount.EntityGroup <> FinancialEntity.EntityGroupEnum.Residents Or _
-            _TargetAccount.EntityGroup <> FinancialEntity.EntityGroupEnum.Residents Then
+        ElseIf _StartAccount.EntityGroup <> FinancialEntity.EntityGroupEnum.Resident Or _
+            _TargetAccount.EntityGroup <> FinancialEntity.EntityGroupEnum.Resident Then
 
             MsgBox("One of the accounts is not a resident account.", MsgBoxStyle.Exclamation)
 
@@ -51,7 +51,7 @@ Public Class frmResidentMerge
             f.dbfind(RestrictionList.DBFindEnum.Description, Globals.GlobalSettings.UserOptions.PrimaryResidentRestriction)
             ' Only residents under the user's primary resident restriction are loaded, so both IDs
             ' must appear in this list for the accounts to count as being in the same facility.
-            residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.Name, FinancialEntity.EntityGroupEnum.Residents, Nothing, Nothing, f, clDatabase.SearchParameterGroup.LogicalOperationEnum.[And])
+            residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.EntityName, FinancialEntity.EntityGroupEnum.Resident, Nothing, Nothing, f, clDatabase.SearchParameterGroup.LogicalOperationEnum.[And])
 
             'If the resident list doesn't include the accounts, then they are in different facilities.
             If residents.Find(_TargetAccount.EntityID) Is Nothing OrElse _
@@ -115,7 +115,7 @@ Public Class frmResidentMerge
         ' here and are rejected later on Save.
         If Globals.GlobalSettings.UserOptions.DisableTransactionsOnClosedResidents AndAlso _
                             Not Entity.IsActive AndAlso _
-                            Entity.EntityGroup = FinancialEntity.EntityGroupEnum.Residents Then
+                            Entity.EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then
             MsgBox("The resident " & Entity.DisplayNameID & " is currently inactive.  You must reopen them to continue.")
             ucStartAccount.Clear()
             ucStartAccount.Focus()
@@ -129,7 +129,7 @@ Public Class frmResidentMerge
 
         If Globals.GlobalSettings.UserOptions.DisableTransactionsOnClosedResidents AndAlso _
                            Not Entity.IsActive AndAlso _
-                           Entity.EntityGroup = FinancialEntity.EntityGroupEnum.Residents Then
+                           Entity.EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then
             MsgBox("The resident " & Entity.DisplayNameID & " is currently inactive.  You must reopen them to continue.")
             ucTargetAccount.Clear()
             ucTargetAccount.Focus()

@@ -267,7 +267,7 @@ Public Class frmResidentPropertyKits
 
     Private Sub cmbPropertyKits_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles cmbPropertyKits.SelectionChangeCommitted
         If Not IsNothing(cmbPropertyKits.SelectedItem) Then
-            _SelectedKit = _PropertyKits.Find(PropertyKitList.FindEnum.PropertyKitID, cmbPropertyKits.SelectedItem.DataValue)
+            _SelectedKit = _PropertyKits.Find(PropertyKitList.FindEnum.ByPropertyKitID, cmbPropertyKits.SelectedItem.DataValue)
             ' The kit's own comment replaces anything already typed in the comment box.
             UpdateDisplay()
         End If
@@ -308,7 +308,7 @@ Public Class frmResidentPropertyKits
 
                 'notification entities
                 Dim objEntities As New libLockdown.FinancialEntityList
-                objEntities.DBFind(True, FinancialEntityList.DBFindEnum.ByEntityGroup, libLockdown.FinancialEntity.EntityGroupEnum.Inventory, True)
+                objEntities.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, libLockdown.FinancialEntity.EntityGroupEnum.Inventory, True)
                 Dim KitOverrideMessage As New Text.StringBuilder
                 KitOverrideMessage.Append(txtComment.Text.Trim())
 

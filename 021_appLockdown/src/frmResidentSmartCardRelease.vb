@@ -88,7 +88,7 @@ Public Class frmResidentSmartCardRelease
     Private Sub LoadInventoryCombo()
         ' This loads all inventory-group entities. The filter then limits the combo to the
         ' configured smart card inventory.
-        _Inventories.DBFind(True, FinancialEntityList.DBFindEnum.Group, FinancialEntity.EntityGroupEnum.Inventory, 0, True)
+        _Inventories.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory, 0, True)
         _Inventories.ActivateFilter("EntityID = " & GlobalSettings.UserOptions.SmartCardPropertyInventoryID(""), "", DataViewRowState.CurrentRows)
         cmbInventories.Items.Clear()
         Dim Entity As FinancialEntity

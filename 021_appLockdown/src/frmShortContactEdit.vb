@@ -138,7 +138,7 @@ Public Class frmShortContactEdit
                 tmpContacts.DBFind(ContactList.DBFindEnum.ByEntityIDAndType, Contact.EntityID, Contact.ContactType.Primary)
                 For Each TmpIterate In tmpContacts
                     If TmpIterate.ContactID <> Contact.ContactID Then
-                        TmpIterate.Type = Contact.ContactType.None
+                        TmpIterate.Type = Contact.ContactType.Unspecified
                         If IsNewEntity = False Then
                             TmpIterate.DBUpdate()
                         End If
@@ -147,7 +147,7 @@ Public Class frmShortContactEdit
             End If
             ' Employer contacts keep the supervisor in SupervisorName, not Title. UpdateDisplay
             ' copies it back into txtTitle.
-            If Contact.Type = Contact.ContactType.Employer Then
+            If Contact.Type = Contact.ContactType.ResidentEmployer Then
                 Contact.SupervisorName = txtTitle.Text
             Else
                 Contact.Title = txtTitle.Text
@@ -179,7 +179,7 @@ Public Class frmShortContactEdit
             ElseIf Mode = EntryMode.Resident Then
                 ' In Resident mode, Primary and Alternate contacts always save "Resident Address"
                 ' as the first name, whatever the editor holds.
-                If Contact.Type = libLockdown.Contact.ContactType.Primary OrElse Contact.Type = libLockdown.Contact.ContactType.None Then
+                If Contact.Type = libLockdown.Contact.ContactType.Primary OrElse Contact.Type = libLockdown.Contact.ContactType.Unspecified Then
                     Contact.FirstName = "Resident Address"
                 End If
                 Contact.HomeStreet = txtHomeStreet.Text
@@ -200,7 +200,7 @@ Public Class frmShortContactEdit
                         Contact.DBNew()
                         ' The authorization form prints only on the first insert of an Authorized
                         ' Account Representative. Later prints go through lnkReprintAuthForm.
-                        If Contact.Type = libLockdown.Contact.ContactType.AuthorizedAccountRepresentative Then
+                        If Contact.Type = libLockdown.Contact.ContactType.AuthorizedContact Then
                             'print
                             RunAccountAuthorizationReport(ViewPrintEnum.Print, Contact.EntityID, Contact)
                         End If
@@ -260,7 +260,7 @@ Public Class frmShortContactEdit
 
                 End If
                 If _Contact Is Nothing = False Then
-                    If _Contact.Type = Contact.ContactType.Employer Then
+                    If _Contact.Type = Contact.ContactType.ResidentEmployer Then
                         txtTitle.Text = _Contact.SupervisorName
                     End If
                 End If
@@ -299,7 +299,7 @@ Public Class frmShortContactEdit
         If _Mode = EntryMode.Bonding Then
             item = New Infragistics.Win.ValueListItem
             item.DisplayText = "Standard"
-            item.DataValue = libLockdown.Contact.ContactType.None
+            item.DataValue = libLockdown.Contact.ContactType.Unspecified
             cmbType.Items.Add(item)
             cmbType.SelectedItem = item
             item = New Infragistics.Win.ValueListItem
@@ -320,7 +320,7 @@ Public Class frmShortContactEdit
                 If _IsDuringDisbursement = False Then
                     item = New Infragistics.Win.ValueListItem
                     item.DisplayText = "Alternate Personal"
-                    item.DataValue = libLockdown.Contact.ContactType.None
+                    item.DataValue = libLockdown.Contact.ContactType.Unspecified
                     cmbType.Items.Add(item)
 
                 End If
@@ -329,7 +329,7 @@ Public Class frmShortContactEdit
             If (_ResMode = ResMode.Employer OrElse _ResMode = ResMode.Unspecified) AndAlso (_IsDuringDisbursement = False) Then
                 item = New Infragistics.Win.ValueListItem
                 item.DisplayText = "Employer"
-                item.DataValue = libLockdown.Contact.ContactType.Employer
+                item.DataValue = libLockdown.Contact.ContactType.ResidentEmployer
                 cmbType.Items.Add(item)
 
             End If
@@ -339,7 +339,7 @@ Public Class frmShortContactEdit
             If _ResMode = ResMode.Unspecified AndAlso _IsDuringDisbursement = False Then
                 item = New Infragistics.Win.ValueListItem
                 item.DisplayText = "Authorized Account Representative"
-                item.DataValue = libLockdown.Contact.ContactType.AuthorizedAccountRepresentative
+                item.DataValue = libLockdown.Contact.ContactType.AuthorizedContact
                 cmbType.Items.Add(item)
             End If
 
@@ -426,7 +426,7 @@ Public Class frmShortContactEdit
             ' Primary and Alternate Personal hide the first-name editor and fill it with "Resident
             ' Address". This keeps first-name validation out of the way, and cmdSave writes the
             ' same text again.
-            If cmbType.SelectedItem.DataValue = Contact.ContactType.Primary Or cmbType.SelectedItem.DataValue = Contact.ContactType.None Then
+            If cmbType.SelectedItem.DataValue = Contact.ContactType.Primary Or cmbType.SelectedItem.DataValue = Contact.ContactType.Unspecified Then
                 SetResidentLocations()
                 lblFirstName.Visible = False
                 txtFirstName.Visible = False
@@ -440,7 +440,7 @@ Public Class frmShortContactEdit
                     lblBirthDay.Visible = True
                     dtBirthDay.Visible = True
                 End If
-            ElseIf cmbType.SelectedItem.DataValue = Contact.ContactType.Employer Then
+            ElseIf cmbType.SelectedItem.DataValue = Contact.ContactType.ResidentEmployer Then
                 SetEmployerLocations()
 
                 lblFirstName.Visible = True
@@ -452,7 +452,7 @@ Public Class frmShortContactEdit
                 lblTitle.Visible = True
                 txtTitle.Visible = True
                 lblTitle.Text = "Supervisor:"
-            ElseIf cmbType.SelectedItem.DataValue = Contact.ContactType.AuthorizedAccountRepresentative Then
+            ElseIf cmbType.SelectedItem.DataValue = Contact.ContactType.AuthorizedContact Then
                 ' Authorized and disbursement contacts use the designer layout. LoadDefaults
                 ' restores it, with all name fields shown.
                 LoadDefaults()
@@ -602,7 +602,7 @@ Public Class frmShortContactEdit
         ' This keys off the stored _Contact.Type, not the combo. The reprint link only appears for
         ' a contact already held as an Authorized Account Representative. _Contact must not be
         ' Nothing here.
-        If _Contact.Type = Contact.ContactType.AuthorizedAccountRepresentative Then
+        If _Contact.Type = Contact.ContactType.AuthorizedContact Then
             lnkReprintAuthForm.Visible = True
         Else
             lnkReprintAuthForm.Visible = False
@@ -728,7 +728,7 @@ Public Class frmShortContactEdit
     ''' </summary>
     Private Function ValidateInfo(ByRef Errors As String) As Boolean
         Dim Ret As Boolean = True
-        Dim Type As Contact.ContactType = Contact.ContactType.None
+        Dim Type As Contact.ContactType = Contact.ContactType.Unspecified
         Type = cmbType.SelectedItem.DataValue
 
         If dtBirthDay.Visible = True Then
@@ -740,10 +740,10 @@ Public Class frmShortContactEdit
         End If
 
         If txtTitle.Text.Trim.Length < 1 AndAlso txtTitle.Visible = True Then
-            If Type = Contact.ContactType.AuthorizedAccountRepresentative OrElse Type = Contact.ContactType.DisbursementContact Then
+            If Type = Contact.ContactType.AuthorizedContact OrElse Type = Contact.ContactType.DisbursementContact Then
                 Errors &= "Missing Relationship" & vbNewLine
 
-            ElseIf Type = Contact.ContactType.Employer Then
+            ElseIf Type = Contact.ContactType.ResidentEmployer Then
                 Errors &= "Missing Supervisor" & vbNewLine
             Else
                 Errors &= "Missing Title" & vbNewLine
@@ -753,7 +753,7 @@ Public Class frmShortContactEdit
         End If
 
         If txtFirstName.Text.Trim.Length < 1 AndAlso txtFirstName.Visible = True Then
-            If Type = Contact.ContactType.Employer Then
+            If Type = Contact.ContactType.ResidentEmployer Then
                 Errors &= "Missing Employer's Name" & vbNewLine
             Else
                 Errors &= "Missing First Name" & vbNewLine
@@ -792,7 +792,7 @@ Public Class frmShortContactEdit
         ' The check is skipped when either phone editor is hidden, as the cell editor is for a
         ' disbursement contact.
         If txtCellPhone.Text.Trim.Length < 10 AndAlso txtCellPhone.Visible = True AndAlso txtPhone.Text.Trim.Length < 10 AndAlso txtPhone.Visible = True Then
-            If Type = Contact.ContactType.AuthorizedAccountRepresentative OrElse Type = Contact.ContactType.DisbursementContact Then
+            If Type = Contact.ContactType.AuthorizedContact OrElse Type = Contact.ContactType.DisbursementContact Then
                 Errors &= "Missing Phone Number" & vbNewLine
                 Ret = False
             End If
@@ -805,7 +805,7 @@ Public Class frmShortContactEdit
         ' The form is reprinted only for a contact whose stored type is Authorized Account
         ' Representative.
         If _Contact Is Nothing = False Then
-            If _Contact.Type = Contact.ContactType.AuthorizedAccountRepresentative Then
+            If _Contact.Type = Contact.ContactType.AuthorizedContact Then
                 RunAccountAuthorizationReport(ViewPrintEnum.Print, _Contact.EntityID, _Contact)
             End If
         End If

@@ -29,7 +29,7 @@ Partial Public Class frmUserOptions
         If MessageBox.Show("This will strip leading zeros off of all ID's.  Are you sure?", "Confirm", MessageBoxButtons.YesNoCancel) = Windows.Forms.DialogResult.Yes Then
 
             SL = New FinancialEntityList
-            SL.DBFind(True, FinancialEntityList.DBFindEnum.eActive, FinancialEntity.EntityGroupEnum.Resident, True)
+            SL.DBFind(True, FinancialEntityList.DBFindEnum.AllActive, FinancialEntity.EntityGroupEnum.Resident, True)
             For Each S In SL
                 ' Parsing and re-formatting drops leading zeros, e.g. "00123" becomes "123". Each
                 ' record is saved as soon as it changes, so records handled before any stop stay
@@ -60,7 +60,7 @@ Partial Public Class frmUserOptions
         If IsNumeric(sIn) Then
 
             ' Only active residents are fetched, so closed accounts are not updated again.
-            SL.DBFind(True, FinancialEntityList.DBFindEnum.eActive, FinancialEntity.EntityGroupEnum.Resident, True)
+            SL.DBFind(True, FinancialEntityList.DBFindEnum.AllActive, FinancialEntity.EntityGroupEnum.Resident, True)
             For Each S In SL
                 ' IDs that are not numeric are skipped and stay open.
                 If IsNumeric(S.ResidentIDString) Then
@@ -107,14 +107,14 @@ Partial Public Class frmUserOptions
 
             ' All products are loaded once before the loop; a vendor product whose ProductID is
             ' not found in this list is removed.
-            productList.DBFind(True, ProductList.DBFindEnum.eAll, 0)
+            productList.DBFind(True, ProductList.DBFindEnum.All, 0)
             vendorProductList.DBFind(VendorProductList.DBFindEnum.eVendor, 0)
 
             vendorProductEnum = vendorProductList.GetLockedEnumerator
 
             While vendorProductEnum.MoveNext
                 vendorProduct = vendorProductEnum.Current
-                If productList.Find(ProductList.FindEnum.eProductID, vendorProduct.ProductID) Is Nothing Then
+                If productList.Find(ProductList.FindEnum.ByProductID, vendorProduct.ProductID) Is Nothing Then
                     vendorProduct.Delete()
                     vendorProduct.DBUpdate(Nothing)
                 End If
@@ -204,7 +204,7 @@ Partial Public Class frmUserOptions
 
                 For Each BulkProduct In BulkProducts
                     ' Get each bulk item's UPCs
-                    ProductUPCList.DBFind(ProductUPCList.DBFindEnum.eProductID, BulkProduct.ProductID)
+                    ProductUPCList.DBFind(ProductUPCList.DBFindEnum.ByProductID, BulkProduct.ProductID)
 
                     ' If the item has UPCs:
                     If (ProductUPCList.Count > 0) Then
@@ -218,7 +218,7 @@ Partial Public Class frmUserOptions
                         End If
 
                         ' Load that product
-                        ActualProducts.DBFind(True, ProductList.DBFindEnum.eProductID, KitList(0).PartProductID)
+                        ActualProducts.DBFind(True, ProductList.DBFindEnum.ByProductID, KitList(0).PartProductID)
 
                         ' Error if not found
                         If ActualProducts.Count <> 1 Then

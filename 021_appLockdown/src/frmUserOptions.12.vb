@@ -320,7 +320,7 @@ Partial Public Class frmUserOptions
                             cdl.DBFind(CashDrawerList.DBFindEnum.Banking_fee_fund_account, 0, True)
 
                             Dim transList As New TransactionList
-                            transList.DBFind(True, TransactionList.DBFindEnum.Transaction_Type, 0, 0, StartDate, EndDate, -1, -1)
+                            transList.DBFind(True, TransactionList.DBFindEnum.ByTransactionType, 0, 0, StartDate, EndDate, -1, -1)
 
                             Dim pfl As New TransactionList
                             Dim drl As New FinancialEntityList
@@ -340,13 +340,13 @@ Partial Public Class frmUserOptions
                                         End If
                                     Next
                                     If Not pfee Then
-                                        drl.DBFind(True, FinancialEntityList.DBFindEnum.Financial_entity_id, ct.PrimaryEntityID, True)
+                                        drl.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, ct.PrimaryEntityID, True)
                                         If drl.Count > 0 Then
                                             ' Only residents whose primary account balance covers
                                             ' the fee are collected for billing. Residents who
                                             ' cannot pay are left out.
                                             If drl.Item(0).GetPrimaryAccountBalance >= FeeAmt Then
-                                                nsfs.DBFind(False, FinancialEntityList.DBFindEnum.Financial_entity_id, ct.PrimaryEntityID, True)
+                                                nsfs.DBFind(False, FinancialEntityList.DBFindEnum.EntityID, ct.PrimaryEntityID, True)
                                             End If
                                         End If
                                     End If
@@ -356,7 +356,7 @@ Partial Public Class frmUserOptions
                             Dim fel As New FinancialEntityList
                             ' The fee fund of the first loaded cash drawer receives every fee,
                             ' whichever drawer the transaction used.
-                            fel.DBFind(True, FinancialEntityList.DBFindEnum.Financial_entity_id, cdl(0).BankingFeeFundID, True)
+                            fel.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, cdl(0).BankingFeeFundID, True)
 
                             FinancialEntity.GroupBillInternal(Nothing, fel(0), FeeAmt, "ATM Fee not preveously charged.", Globals.GlobalSettings.CashDrawer.BankAccountID, nsfs, Date.Now, Date.Now, "", 0)
                             MessageBox.Show("Billing complete")

@@ -24,7 +24,7 @@ Partial Public Class frmUserOptions
             Dim Transaction As libLockdown.Transaction
             Dim Transactions As New libLockdown.TransactionList
 
-            Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.TypeList, libLockdown.FinancialEntity.EntityGroupEnum.Inmate, True)
+            Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.TypeList, libLockdown.FinancialEntity.EntityGroupEnum.Resident, True)
 
             For Each iEntity In Entities
 

@@ -26,7 +26,7 @@ Partial Public Class frmUserOptions
 
             Dim fImport As New PRITANIXInventoryImport
             For Each fiFile In diFolder.GetFiles("Comm_*.csv")
-                LogToLog4Net("Importing: " & fiFile.FullName, EventLogType.Starting, New LogWrapper(Me.GetType))
+                LogToLog4Net("Importing: " & fiFile.FullName, EventLogType.Information, New LogWrapper(Me.GetType))
                 Try
                     ' A new importer for each file keeps one file's state from carrying into the
                     ' next.
@@ -319,7 +319,7 @@ Partial Public Class frmUserOptions
         If sPass.ToUpper() = "MICROPACHYCEPHALOSAURUS" Then
 
             Dim com As New FinancialEntityList
-            com.DBFind(True, FinancialEntityList.DBFindEnum.FindByEntityGroup, FinancialEntity.EntityGroupEnum.Inmate)
+            com.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident)
 
             For Each ent As FinancialEntity In com
                 ' Values above 1,000,000 are reduced by 990,000 and saved. Values from 10,000 to

@@ -106,7 +106,7 @@ Partial Public Class frmUserOptions
         Dim itm As New Infragistics.Win.ValueListItem
         itm = New Infragistics.Win.ValueListItem
         itm.DisplayText = "Job Assignment"
-        itm.DataValue = Transaction.PayrollType.JobAssignment
+        itm.DataValue = Transaction.PayrollType.ByJobAssignment
         Me.cmbPayrollMethod.Items.Add(itm)
         ' Same fixed-position selection as the scan formats: 0, 1 and 2 must match the order of
         ' the Add calls.
@@ -131,7 +131,7 @@ Partial Public Class frmUserOptions
         Dim oRestrictions As New RestrictionList
         oRestrictions.dbfind(RestrictionList.DBFindEnum.Active, 0)
         Dim oEntities As New EntitySetList
-        oEntities.DBFind(EntitySetList.DBFindEnum.ID, "IT DOESNT MATTER WHAT I PUT HERE!!!! YAY!!!")
+        oEntities.DBFind(EntitySetList.DBFindEnum.ByID, "IT DOESNT MATTER WHAT I PUT HERE!!!! YAY!!!")
         Dim oEntityset As EntitySet
 
         ' Only active restrictions marked for manual assignment are considered; z counts them.
@@ -209,7 +209,7 @@ Partial Public Class frmUserOptions
 
         Dim p As CashDrawer
         Dim oCashDrawers As New CashDrawerList
-        oCashDrawers.DBFind(CashDrawerList.DBFindEnum.PettyCash, 0, True)
+        oCashDrawers.DBFind(CashDrawerList.DBFindEnum.AllPettyCash, 0, True)
         oCashDrawers.ActivateFilter("", "Name ASC", System.Data.DataViewRowState.CurrentRows)
         ' The blank entry with value 0 stands for no petty cash drawer and stays at index 0.
         itm = New Infragistics.Win.ValueListItem

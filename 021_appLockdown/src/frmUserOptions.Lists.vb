@@ -42,7 +42,7 @@ Partial Public Class frmUserOptions
     End Function
 
     Private Function FundItems() As List(Of KeyValuePair(Of Object, String))
-        Return EntityItems(FinancialEntityList.DBFindEnum.ByEntityGroup, FinancialEntity.EntityGroupEnum.Fund, "IsActive = 1 and IsBondFund=0")
+        Return EntityItems(FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Fund, "IsActive = 1 and IsBondFund=0")
     End Function
 
     Private Sub DisplayFunds()

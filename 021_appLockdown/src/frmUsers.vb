@@ -24,13 +24,13 @@ Public Class frmUsers
             ' With show-all on, admins list internal and admin users, and others list external and
             ' internal users. By default only internal users are listed.
             If _ShowAllUsers Then
-                If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.Admin) Then
+                If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.IsAdmin) Then
                     dbstring = UserList.DBFindEnum.AllInternalAndAdminUsers
                 Else
                     dbstring = UserList.DBFindEnum.AllExternalandInternalUsers
                 End If
             Else
-                dbstring = UserList.DBFindEnum.AllInternalUsers
+                dbstring = UserList.DBFindEnum.InternalUsers
             End If
 
             _UserList.DBFind(dbstring, 0)
@@ -317,11 +317,11 @@ Public Class frmUsers
 
                 'IF THIS USER ISN"T ADMIN THEN MAKE SURE THERE"S ANOTHER ADMIN IN THE SYSTEM IF WE ARE ADDING A NEW ADMIN USER HERE...
 
-                If Not _CurrentUser.IsAllowed(User.UserAccessFlag.Admin) Then
-                    duptrip.DBFind(UserList.DBFindEnum.ByAllowedUserAccessFlag, User.UserAccessFlag.Admin)
+                If Not _CurrentUser.IsAllowed(User.UserAccessFlag.IsAdmin) Then
+                    duptrip.DBFind(UserList.DBFindEnum.ByAllowedUserAccessFlag, User.UserAccessFlag.IsAdmin)
 
                     For Each TestUser As User In duptrip
-                        If TestUser.IsAllowed(User.UserAccessFlag.Admin) And TestUser.UserID <> _CurrentUser.UserID Then
+                        If TestUser.IsAllowed(User.UserAccessFlag.IsAdmin) And TestUser.UserID <> _CurrentUser.UserID Then
                             AUu = True
                         End If
                     Next
@@ -464,7 +464,7 @@ Public Class frmUsers
                     ' added to or removed from _CurrentUser, so the saved membership matches what
                     ' the security dialog left. This must stay above the clear on 1216, which
                     ' empties that list.
-                    Dim Ugas As UserGroupAssignment = _GroupAssignments.Find(UserGroupAssignmentList.FindEnum.UserID, Usr.UserID)
+                    Dim Ugas As UserGroupAssignment = _GroupAssignments.Find(UserGroupAssignmentList.FindEnum.ByUserID, Usr.UserID)
                     If Ugas Is Nothing Then
                         _CurrentUser.RemoveGroupAssignment(Usr.UserID)
                     Else

@@ -23,7 +23,7 @@ Public Class frmVendingLocationEdit
             Dim CurrentDetails As VendingLocationDetailList = New VendingLocationDetailList
             ' VendingLoc is non-null here, because Load closes the form when no location is
             ' available.
-            CurrentDetails.DBFind(True, VendingLocationDetailList.DBFindEnum.VendingLocationID, VendingLoc.VendingLocationID)
+            CurrentDetails.DBFind(True, VendingLocationDetailList.DBFindEnum.ByVendingLocationID, VendingLoc.VendingLocationID)
 
             'Now, let's get our changes
             Dim NewDetails As List(Of ucVendingLocationDetails.VendLocStruct) = UcVendingLocationDetails1.GetVendingLocationDetails
@@ -63,7 +63,7 @@ Public Class frmVendingLocationEdit
                     HadDetailChanges = True
                 End If
                 ' This assumes every edited slot's ID exists in CurrentDetails.
-                Dim deet As VendingLocationDetail = CurrentDetails.FindByType(VendingLocationDetailList.FindEnum.VendingLocationDetailID, editloc.LocDetailID)
+                Dim deet As VendingLocationDetail = CurrentDetails.FindByType(VendingLocationDetailList.FindEnum.ByVendingLocationDetailID, editloc.LocDetailID)
                 deet.VendingRow = editloc.VendRow
                 deet.VendingColumn = editloc.VendCol
                 deet.DBUpdate(Nothing)

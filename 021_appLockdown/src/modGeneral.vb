@@ -1011,8 +1011,8 @@ Module modGeneral
         Dim Location As FinancialEntity
 
         Dim Inventories As FinancialEntityList = New FinancialEntityList
-        Inventories.DBFind(True, FinancialEntityList.DBFindEnum.Find_ByEntityGroup,
-            FinancialEntity.EntityGroupEnum.Entity_Inventory, True)
+        Inventories.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup,
+            FinancialEntity.EntityGroupEnum.Inventory, True)
 
         For Each Location In Inventories
             If Location.IsActive Then
@@ -1102,8 +1102,8 @@ Module modGeneral
         Dim Location As FinancialEntity
 
         Dim Inventories As FinancialEntityList = New FinancialEntityList
-        Inventories.DBFind(True, FinancialEntityList.DBFindEnum.Find_ByEntityGroup,
-            FinancialEntity.EntityGroupEnum.Entity_Inventory, True)
+        Inventories.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup,
+            FinancialEntity.EntityGroupEnum.Inventory, True)
 
         For Each Location In Inventories
             If Location.IsActive Then
@@ -1436,7 +1436,7 @@ Module modGeneral
         Dim Group As Restriction
         Dim Groups As New RestrictionList
 
-        Groups.DBFind(RestrictionList.DBFindEnum.FindAllActive, 0)
+        Groups.DBFind(RestrictionList.DBFindEnum.AllActive, 0)
         Groups.ActivateFilter("", "Name ASC", DataViewRowState.CurrentRows)
 
         For Each Group In Groups
@@ -1459,7 +1459,7 @@ Module modGeneral
         Dim AllGroups As New RestrictionList
 
         ' All restrictions are loaded, inactive ones included, so any checked group can be copied.
-        AllGroups.DBFind(RestrictionList.DBFindEnum.FindAll, 0)
+        AllGroups.DBFind(RestrictionList.DBFindEnum.All, 0)
 
         For Each Group As Restriction In clbGroups.CheckedItems
             AllGroups.CopyInto(SelectedGroups.BaseDataset, "RestrictionID = " & Group.RestrictionID, DataViewRowState.CurrentRows)
@@ -1591,7 +1591,7 @@ Module modGeneral
             InventoryProducts = InventoryLocation.GetInventoryProducts()
 
             AllResidents = New FinancialEntityList
-            AllResidents.DBFind(True, FinancialEntityList.DBFindEnum.Find_ByEntityGroupAndSubGroup, FinancialEntity.EntityGroupEnum.Entity_Resident, FinancialEntity.ResidentSubGroups.All, 0)
+            AllResidents.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroupAndSubGroup, FinancialEntity.EntityGroupEnum.Resident, FinancialEntity.ResidentSubGroups.All, 0)
 
             GeneratedResidents = New FinancialEntityList
             IDList = New System.Text.StringBuilder
@@ -1632,7 +1632,7 @@ Module modGeneral
                     Resident.FirstName = "Test"
                     Resident.LastName = "Inmate " & InmateNum
                     Resident.IsActive = True
-                    Resident.EntityGroup = FinancialEntity.EntityGroupEnum.Entity_Resident
+                    Resident.EntityGroup = FinancialEntity.EntityGroupEnum.Resident
                     Resident.ResidentIDString = NewID
                     Resident.Location1 = "Training"
                 End If
@@ -1650,7 +1650,7 @@ Module modGeneral
 
             IDList.Append(")")
 
-            GeneratedResidents.DBFind(True, FinancialEntityList.DBFindEnum.Find_ByResidentIDList, IDList.ToString, 0, 0)
+            GeneratedResidents.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDList, IDList.ToString, 0, 0)
 
             Products = New ProductList
             Products.DBFind(True, ProductList.DBFindEnum.FindAllActive, 0)

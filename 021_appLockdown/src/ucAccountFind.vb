@@ -548,29 +548,29 @@ Partial Public Class ucAccountFind
             If IsActive And Not Me._DisplayInactive Then
                 If Me._DisplayMerged Then
                     If Me._FuzzySearch Then
-                        Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.NameFuzzy_and_ActiveStatus_MergeStatus, vstrNameSearch, libLockdown.FinancialEntity.EntityGroupEnum.Employers)
+                        Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.NameFuzzy_and_ActiveStatus_MergeStatus, vstrNameSearch, libLockdown.FinancialEntity.EntityGroupEnum.Employer)
                     Else
-                        Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.Name_and_ActiveStatus_MergeStatus, vstrNameSearch, libLockdown.FinancialEntity.EntityGroupEnum.Employers)
+                        Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.Name_and_ActiveStatus_MergeStatus, vstrNameSearch, libLockdown.FinancialEntity.EntityGroupEnum.Employer)
                     End If
                 Else
                     If Me._FuzzySearch Then
-                        Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.NameFuzzy_and_ActiveStatus, vstrNameSearch, libLockdown.FinancialEntity.EntityGroupEnum.Employers)
+                        Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.NameFuzzy_and_ActiveStatus, vstrNameSearch, libLockdown.FinancialEntity.EntityGroupEnum.Employer)
                     Else
-                        Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.Name_and_ActiveStatus, vstrNameSearch, libLockdown.FinancialEntity.EntityGroupEnum.Employers)
+                        Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.Name_and_ActiveStatus, vstrNameSearch, libLockdown.FinancialEntity.EntityGroupEnum.Employer)
                     End If
                 End If
             Else
                 If Me._DisplayMerged Then
                     If Me._FuzzySearch Then
-                        Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.NameFuzzy_and_MergeStatus, vstrNameSearch, libLockdown.FinancialEntity.EntityGroupEnum.Employers)
+                        Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.NameFuzzy_and_MergeStatus, vstrNameSearch, libLockdown.FinancialEntity.EntityGroupEnum.Employer)
                     Else
-                        Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.Name_and_MergeStatus, vstrNameSearch, libLockdown.FinancialEntity.EntityGroupEnum.Employers)
+                        Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.Name_and_MergeStatus, vstrNameSearch, libLockdown.FinancialEntity.EntityGroupEnum.Employer)
                     End If
                 Else
                     If Me._FuzzySearch Then
-                        Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.NameFuzzy, vstrNameSearch, libLockdown.FinancialEntity.EntityGroupEnum.Employers)
+                        Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.NameFuzzy, vstrNameSearch, libLockdown.FinancialEntity.EntityGroupEnum.Employer)
                     Else
-                        Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.Name, vstrNameSearch, libLockdown.FinancialEntity.EntityGroupEnum.Employers)
+                        Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityName, vstrNameSearch, libLockdown.FinancialEntity.EntityGroupEnum.Employer)
                     End If
                 End If
             End If
@@ -918,17 +918,17 @@ Partial Public Class ucAccountFind
                 Next
             End If
             If Me._bShowDebitFunds Then
-                Me._Funds.DBFind(False, libLockdown.FinancialEntityList.DBFindEnum.Debit_Fund_Entity_Group_SubGroup, libLockdown.FinancialEntity.EntityGroupEnum.SiteFunds, libLockdown.FinancialEntity.FundSubGroups.DebitFunds)
+                Me._Funds.DBFind(False, libLockdown.FinancialEntityList.DBFindEnum.Debit_Fund_Entity_Group_SubGroup, libLockdown.FinancialEntity.EntityGroupEnum.SiteFund, libLockdown.FinancialEntity.FundSubGroups.DebitFunds)
             End If
 
             If Me._bShowEmployers Then
                 Me.SortStyle = Infragistics.Win.ValueListSortStyle.Ascending
-                Me._Funds.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.Name_and_EntityGroup_Employers, libLockdown.FinancialEntity.EntityGroupEnum.Employers)
+                Me._Funds.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.Name_and_EntityGroup_Employers, libLockdown.FinancialEntity.EntityGroupEnum.Employer)
             End If
 
             If Me._bShowBondsmen Then
                 Me.SortStyle = Infragistics.Win.ValueListSortStyle.Ascending
-                Me._Funds.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.All, libLockdown.FinancialEntity.EntityGroupEnum.Bondsmen)
+                Me._Funds.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.All, libLockdown.FinancialEntity.EntityGroupEnum.Bondsman)
             End If
 
             ' With no fund sources the list is emptied and unsorted. Search results then keep the
@@ -980,17 +980,17 @@ Partial Public Class ucAccountFind
             'for each entity
             vblnAdd = False
             If Me.IncludeFund(Entity) Then
-                If ((Entity.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Residents AndAlso _
+                If ((Entity.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Resident AndAlso _
                         Me._bShowResidents) OrElse _
-                    (Entity.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.SiteFunds AndAlso Me._bShowSiteFunds) OrElse _
-                    (Entity.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.SiteFunds AndAlso Me._bShowBondSiteFunds) OrElse _
-                    (Entity.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.SiteFunds AndAlso Entity.ResidentSubGroup = libLockdown.FinancialEntity.ResidentSubGroups.DebitFunds AndAlso Me._bShowDebitFunds) OrElse _
-                    (Entity.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Employers AndAlso Me._bShowEmployers) OrElse _
-                    (Entity.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Bondsmen AndAlso Me._bShowBondsmen)) _
+                    (Entity.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.SiteFund AndAlso Me._bShowSiteFunds) OrElse _
+                    (Entity.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.SiteFund AndAlso Me._bShowBondSiteFunds) OrElse _
+                    (Entity.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.SiteFund AndAlso Entity.ResidentSubGroup = libLockdown.FinancialEntity.ResidentSubGroups.DebitFunds AndAlso Me._bShowDebitFunds) OrElse _
+                    (Entity.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Employer AndAlso Me._bShowEmployers) OrElse _
+                    (Entity.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Bondsman AndAlso Me._bShowBondsmen)) _
                     AndAlso ((Entity.IsActive Or Me._DisplayInactive) Or SearchType = SearchType.ByID) Then
                     'Item is active
                     vbitm = New ValueListItem
-                    If Entity.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Residents Then
+                    If Entity.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Resident Then
                         Select Case libLockdown.Globals.GlobalSettings.UserOptions.ResidentSearchFormat
                             Case libLockdown.UserOptions.ResidentSearchFormatEnum.IDLastNameCommaFirstName
                                 vbitm.DisplayText = Entity.DisplayNameID

@@ -31,7 +31,7 @@ Public Class ucAccountForfeitureDisbursement
             UpdateTransactions()
             ResetInputs()
             Funds.DBFind(True,
-                         FinancialEntityList.DBFindEnum.FindByEntityID,
+                         FinancialEntityList.DBFindEnum.EntityID,
                          GlobalSettings.UserOptions.ForfeitureEntityID)
 
             ' Without a fund, Save refuses to run.
@@ -211,7 +211,7 @@ Public Class ucAccountForfeitureDisbursement
         ' from the fund's CheckPayTo.
         If GlobalSettings.UserOptions.IncludeFundsInInstitution AndAlso
                 GlobalSettings.UserOptions.CheckPrintAddress Then
-            ContactInfoList.DBFind(ContactList.DBFindEnum.FindByEntityID,
+            ContactInfoList.DBFind(ContactList.DBFindEnum.ByEntityID,
                                    ForfeitureFund.EntityID)
             If ContactInfoList.Count > 0 Then
                 ContactInformation = ContactInfoList(0)
@@ -286,7 +286,7 @@ Public Class ucAccountForfeitureDisbursement
 
             ' The IDs are passed as one parenthesised list such as "(12,15,31)". The empty case is
             ' already rejected above.
-            TransList.DBFind(True, TransactionList.DBFindEnum.FindTransactionByParentTransactionIDList, "(" + String.Join(",", ParentTransactionIDsSelected) + ")")
+            TransList.DBFind(True, TransactionList.DBFindEnum.TransactionsByParentTransactionIDList, "(" + String.Join(",", ParentTransactionIDsSelected) + ")")
 
             ' Keeps only the transactions whose secondary entity is the forfeiture fund. Only
             ' those get linked to the new check.
@@ -341,7 +341,7 @@ Public Class ucAccountForfeitureDisbursement
 
             ' Void loads the selected parent transactions themselves. Save loads the transactions
             ' found by parent ID instead.
-            TransList.DBFind(True, TransactionList.DBFindEnum.FindByTransactionsIDLISt, "(" + String.Join(",", ParentTransactionIDsSelected) + ")")
+            TransList.DBFind(True, TransactionList.DBFindEnum.TransactionIDInList, "(" + String.Join(",", ParentTransactionIDsSelected) + ")")
 
             ' The fix screen reports back through TransactionFixed or TransactionsFixed, which
             ' reload the grid.

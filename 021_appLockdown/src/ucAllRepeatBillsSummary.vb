@@ -16,7 +16,7 @@ Public Class ucAllRepeatBillsSummary
     End Sub
 
     Public Sub Start()
-        _RepeatBills.DBFind(SavedTransactionList.DBFindEnum.dbfUserID, "")
+        _RepeatBills.DBFind(SavedTransactionList.DBFindEnum.ByUserID, "")
         _RepeatBills.ActivateFilter("", "Name ASC", DataViewRowState.CurrentRows)
         ' Hide save button if access is denied
         If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.atChangeTransactions) OrElse Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.atGlobalChanges) Then
@@ -66,7 +66,7 @@ Public Class ucAllRepeatBillsSummary
             Dim _Accts As New FinancialEntityList
             Dim ID As Integer = e.Row.GetCellText(ugb.Columns("EntityID"))
             Dim Acct As FinancialEntity
-            _Accts.DBFind(True, FinancialEntityList.DBFindEnum.dbfID, ID, 0, 0)
+            _Accts.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, ID, 0, 0)
             If _Accts.Count > 0 Then
                 Acct = _Accts.Item(0)
             End If
@@ -85,7 +85,7 @@ Public Class ucAllRepeatBillsSummary
             If iUserID = 0 Then
                 e.Row.Cells("AvailableTo").Value = "Everyone"
             Else
-                _Users.DBFind(UserList.DBFindEnum.dbfID, iUserID)
+                _Users.DBFind(UserList.DBFindEnum.ByUserID, iUserID)
 
                 Dim u As User
                 If _Users.Count > 0 Then

@@ -140,11 +140,11 @@ Public Class ucBillGroup
                 If rfundList IsNot Nothing Then
                     If rfundList.Count > 0 Then
                         For Each fund In rfundList
-                            TestRestriction.dbfind(True, RestrictionList.DBFindEnum.FindByID, fund.RestrictionID)
+                            TestRestriction.dbfind(True, RestrictionList.DBFindEnum.ByID, fund.RestrictionID)
                             TestRestriction.ActivateFilter("IsActive = TRUE")
                             If TestRestriction IsNot Nothing AndAlso TestRestriction.Count > 0 Then
                                 AssignList.DBFind(RestrictionAssignmentList.DBFindEnum.FindByRestrictID, TestRestriction.Item(0).RestrictionID)
-                                rules.DBFind(True, RestrictionRuleList.DBFindEnum.FindByRestrictionID, TestRestriction.Item(0).RestrictionID)
+                                rules.DBFind(True, RestrictionRuleList.DBFindEnum.ByRestrictionID, TestRestriction.Item(0).RestrictionID)
                                 If AssignList IsNot Nothing AndAlso rules IsNot Nothing Then
                                     For Each Ent In Residents
                                         ' AssignList is re-filtered per resident. Any assignment
@@ -182,7 +182,7 @@ Public Class ucBillGroup
 
                     ' The group fund must exist before charging. A missing fund throws into the
                     ' Catch, which reports "Bill Failed" with nothing billed.
-                    EntityList.DBFind(True, FinancialEntityList.DBFindEnum.FindByID, Globals.GlobalSettings.UserOptions.ReleaseGroupFundEntityID(""))
+                    EntityList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Globals.GlobalSettings.UserOptions.ReleaseGroupFundEntityID(""))
                     If EntityList.Count < 1 Then
                         Throw New Exception("Could not locate collection fund.")
                     End If
@@ -261,24 +261,24 @@ Public Class ucBillGroup
             Residents.Clear()
 
             rList = New RestrictionList
-            rList.DBFind(RestrictionList.DBFindEnum.FindByID, restric.RestrictionID)
+            rList.DBFind(RestrictionList.DBFindEnum.ByID, restric.RestrictionID)
             ' A nonzero primary resident restriction is also loaded into rList. It is then
             ' combined with the chosen one, using And for manual groups and Or for auto groups.
             If Globals.GlobalSettings.UserOptions.PrimaryResidentRestriction("") <> 0 Then
-                rList.DBFind(False, RestrictionList.DBFindEnum.FindByID, Globals.GlobalSettings.UserOptions.PrimaryResidentRestriction(""))
+                rList.DBFind(False, RestrictionList.DBFindEnum.ByID, Globals.GlobalSettings.UserOptions.PrimaryResidentRestriction(""))
             End If
 
             ' A restriction marked both manual and auto runs both queries in turn.
             If restric.IsManualAssign Then
                 If chkAllowClosed.Checked Then
-                    Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.FindByGroup, DirectCast(FinancialEntity.EntityGroupEnum.Resident, System.Enum), 0, 0, rList, clDatabase.SearchParameterGroup.LogicalOperationEnum.And)
+                    Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.EntityGroup, DirectCast(FinancialEntity.EntityGroupEnum.Resident, System.Enum), 0, 0, rList, clDatabase.SearchParameterGroup.LogicalOperationEnum.And)
                 Else
                     Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.FindActivePlusNames, DirectCast(FinancialEntity.EntityGroupEnum.Resident, System.Enum), 0, 0, rList, clDatabase.SearchParameterGroup.LogicalOperationEnum.And)
                 End If
             End If
             If restric.IsAutoAssign Then
                 If chkAllowClosed.Checked Then
-                    Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.FindByGroup, DirectCast(FinancialEntity.EntityGroupEnum.Resident, System.Enum), 0, 0, rList, False, clDatabase.SearchParameterGroup.LogicalOperationEnum.Or, True, True)
+                    Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.EntityGroup, DirectCast(FinancialEntity.EntityGroupEnum.Resident, System.Enum), 0, 0, rList, False, clDatabase.SearchParameterGroup.LogicalOperationEnum.Or, True, True)
                 Else
                     Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.FindActivePlusNames, DirectCast(FinancialEntity.EntityGroupEnum.Resident, System.Enum), 0, 0, rList, False, clDatabase.SearchParameterGroup.LogicalOperationEnum.Or, True, True)
                 End If

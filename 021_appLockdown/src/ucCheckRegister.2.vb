@@ -399,7 +399,7 @@ Partial Public Class ucCheckRegister
             Checks.DBFind(True, TransactionList.DBFindEnum.RegisterChecks, BankAccountID)
             Checks.DBFind(False, TransactionList.DBFindEnum.RegisterChecks_RecUC, BankAccountID)
         Else
-            Checks.DBFind(True, TransactionList.DBFindEnum.All, "0")
+            Checks.DBFind(True, TransactionList.DBFindEnum.AllTransactions, "0")
             Checks.DBFind(False, TransactionList.DBFindEnum.RegisterChecks_RecUC, "0")
         End If
         ' The hash is built after both queries, so it covers every row loaded into Checks. It is

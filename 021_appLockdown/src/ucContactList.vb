@@ -321,11 +321,11 @@ Public Class ucContactList
                     ' The contact must be of the proper type for a resident
                     If objNewCont.Type = Contact.ContactType.Primary Then
                         objNewCont.Type = Contact.ContactType.Other
-                    ElseIf objNewCont.Type = Contact.ContactType.Employer Then
+                    ElseIf objNewCont.Type = Contact.ContactType.ResidentEmployer Then
                         MessageBox.Show("An employer cannot be the primary contact for a resident.", "Lockdown")
-                    ElseIf objNewCont.Type = Contact.ContactType.AuthContact Then
+                    ElseIf objNewCont.Type = Contact.ContactType.AuthorizedContact Then
                         MessageBox.Show("An authorized contact cannot be the primary contact for a resident.", "Lockdown")
-                    ElseIf objNewCont.Type = Contact.ContactType.Disbursement Then
+                    ElseIf objNewCont.Type = Contact.ContactType.DisbursementContact Then
                         MessageBox.Show("A disbursement contact cannot be the primary contact for a resident.", "Lockdown")
                     Else
 
@@ -388,10 +388,10 @@ Public Class ucContactList
         If e.Row.Cells("Type").Value = Contact.ContactType.Primary Then
             e.Row.Cells("DisplayName").Appearance.Image = lblMain.Appearance.Image
             e.Row.Cells("DisplayName").Appearance.ImageHAlign = Infragistics.Win.HAlign.Left
-        ElseIf e.Row.Cells("Type").Value = Contact.ContactType.Clerk Then
+        ElseIf e.Row.Cells("Type").Value = Contact.ContactType.ClerkOfCourts Then
             e.Row.Cells("DisplayName").Appearance.Image = picClerk.Image
             e.Row.Cells("DisplayName").Appearance.ImageHAlign = Infragistics.Win.HAlign.Left
-        ElseIf (e.Row.Cells("Type").Value = Contact.ContactType.AuthContact OrElse e.Row.Cells("Type").Value = Contact.ContactType.Disbursement) Then
+        ElseIf (e.Row.Cells("Type").Value = Contact.ContactType.AuthorizedContact OrElse e.Row.Cells("Type").Value = Contact.ContactType.DisbursementContact) Then
             e.Row.Cells("DisplayName").Appearance.Image = picAuthContact.Image
             e.Row.Cells("DisplayName").Appearance.ImageHAlign = Infragistics.Win.HAlign.Left
         End If

@@ -113,10 +113,10 @@ Public Class ucDebtWriteoff
                     lblPaidTo.Visible = True
                     payee = New FinancialEntityList
                     agency = New FinancialEntityList
-                    payee.DBFind(True, FinancialEntityList.DBFindEnum.ByID, gridTransactions.Selected.Rows(0).Cells("PrimaryEntityID").Value)
+                    payee.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, gridTransactions.Selected.Rows(0).Cells("PrimaryEntityID").Value)
                     lblPaidBy.Text = payee(0).DisplayName
 
-                    agency.DBFind(True, FinancialEntityList.DBFindEnum.ByID, gridTransactions.Selected.Rows(0).Cells("SecEntityID").Value)
+                    agency.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, gridTransactions.Selected.Rows(0).Cells("SecEntityID").Value)
                     lblPaidTo.Text = agency(0).DisplayName
                 End If
             End If
@@ -147,7 +147,7 @@ Public Class ucDebtWriteoff
                         If agency.OldDebtWriteOffEnabled = True Then
                             ' Only inmate accounts are eligible. Any other entity group hides the
                             ' row.
-                            If Not fin.EntityGroup = FinancialEntity.EntityGroupEnum.Inmate Then
+                            If Not fin.EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then
                                 _Selected(CInt(e.Row.Cells("TransactionID").Value)) = False
                                 e.Row.Cells("Select").Value = False
                                 e.Row.Hidden = True

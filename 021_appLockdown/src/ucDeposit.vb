@@ -269,7 +269,7 @@ Public Class ucDeposit
         If libLockdown.Globals.GlobalSettings.UserOptions.EnableCashDrawerStashing AndAlso (libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.AllowViewStashes) OrElse _
                 libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.AllowBuyStashes)) Then
             Dim list As New libLockdown.TransactionGroupList
-            list.DBFind(libLockdown.TransactionGroupList.DBFindEnum.Find_By_Type, libLockdown.TransactionGroup.Types.CashDrawerStash)
+            list.DBFind(libLockdown.TransactionGroupList.DBFindEnum.ByType, libLockdown.TransactionGroup.Types.CashDrawerStash)
             ' The notice shows only when at least one stash group exists.
             picInfo.Visible = (list.Count > 0)
             lblInfo.Visible = (list.Count > 0)
@@ -601,7 +601,7 @@ Public Class ucDeposit
             ' Each ticked row's transaction is fetched again by ID, rather than taken from the
             ' grid's bound list, before the deposit is made.
             If row.Cells.Item("Include").Value = True Then
-                list.DBFind(False, libLockdown.TransactionList.DBFindEnum.Find_By_ID, row.Cells("TransactionID").Value)
+                list.DBFind(False, libLockdown.TransactionList.DBFindEnum.TransactionByID, row.Cells("TransactionID").Value)
             End If
         Loop
 

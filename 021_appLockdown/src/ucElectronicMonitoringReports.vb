@@ -23,7 +23,7 @@ Public Class ucElectronicMonitoringReports
         ' Initialize Variables, Vales, and other things
         dtStartDate.Value = Today().Date
         dtEndDate.Value = Today().Date
-        _Users.DBFind(UserList.DBFindEnum.IsActive, 0)
+        _Users.DBFind(UserList.DBFindEnum.AllActiveUsers, 0)
         LoadUserCombo()
         LoadJurisdictionCombo()
         LoadDistrictCombo()
@@ -238,7 +238,7 @@ Public Class ucElectronicMonitoringReports
         cmbJurisdiction.SelectedIndex = 0
         ' Entries that are blank after trimming are skipped, so "" stays unique to "All
         ' Jurisdictions".
-        ds = FinancialEntityList.DBLoadDS(libLockdown.FinancialEntityList.DBLoadEnum.Jurisdictions, 0, 0, 0)
+        ds = FinancialEntityList.DBLoadDS(libLockdown.FinancialEntityList.DBLoadEnum.Jurisdiction, 0, 0, 0)
 
         For Each dr As DataRow In ds.Tables(0).Rows
             Striped = CStr(dr.Item("Jurisdiction")).Trim
@@ -267,7 +267,7 @@ Public Class ucElectronicMonitoringReports
         objItem.DataValue = ""
         cmbDistrict.Items.Add(objItem)
         cmbDistrict.SelectedIndex = 0
-        ds = FinancialEntityList.DBLoadDS(libLockdown.FinancialEntityList.DBLoadEnum.Districts, 0, 0, 0)
+        ds = FinancialEntityList.DBLoadDS(libLockdown.FinancialEntityList.DBLoadEnum.District, 0, 0, 0)
 
         For Each dr As DataRow In ds.Tables(0).Rows
             ' A District that is blank after trimming is skipped.
@@ -297,7 +297,7 @@ Public Class ucElectronicMonitoringReports
         objItem.DataValue = ""
         cmbType.Items.Add(objItem)
         cmbType.SelectedIndex = 0
-        ds = FinancialEntityList.DBLoadDS(libLockdown.FinancialEntityList.DBLoadEnum.EMTypes, 0, 0, 0)
+        ds = FinancialEntityList.DBLoadDS(libLockdown.FinancialEntityList.DBLoadEnum.EMType, 0, 0, 0)
 
         For Each dr As DataRow In ds.Tables(0).Rows
             ' An EMType that is blank after trimming is skipped.

@@ -59,7 +59,7 @@ Public Class ucFundSweep
         Me.dtBalanceDate.Value = Date.Today
         Me.dtBalanceEnd.Value = Date.Today
         Dim SweepEntities As New FinancialEntityList
-        SweepEntities.DBFind(True, FinancialEntityList.DBFindEnum.SrchEntityID, Globals.GlobalSettings.UserOptions.SweepEntityID(""))
+        SweepEntities.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Globals.GlobalSettings.UserOptions.SweepEntityID(""))
         ' Leaving here keeps _IsLoading True, so no later event ever fills the grid.
         If SweepEntities.Count < 1 Then
             MsgBox("The sweep fund will need to be selected in the options first.  This is only required once.")
@@ -380,7 +380,7 @@ Public Class ucFundSweep
         ' list.
         For Each urw In Me.gridFunds.Rows
             If CBool(Me._dctInclude(CLng(urw.Cells("EntityID").Value))) Then
-                fei.DBFind(False, FinancialEntityList.DBFindEnum.SrchEntityID, urw.Cells("EntityID").Value)
+                fei.DBFind(False, FinancialEntityList.DBFindEnum.EntityID, urw.Cells("EntityID").Value)
                 fefund = fei.Find(CLng(urw.Cells("EntityID").Value))
 
                 ' Compared in cents with the fund's balance on the selected bank account. A normal

@@ -22,7 +22,7 @@ Public Class ucGroupPay
         UcAccountFind1.Focus()
         ' The check prints by default if either user option asks for it.
         UcCheck1.PrintCheck = GlobalSettings.UserOptions.CheckPrintDefault("") Or GlobalSettings.UserOptions.PrintCheckByDefault("")
-        UcCheck1.BankAccount = GlobalSettings.BankAccountsAll.Find(BankAccountList.FindEnum.ID, GlobalSettings.CashDrawer.BankAccountID)
+        UcCheck1.BankAccount = GlobalSettings.BankAccountsAll.Find(BankAccountList.FindEnum.ByID, GlobalSettings.CashDrawer.BankAccountID)
         UcCheck1.Start()
         LoadRestrictionsCombo()
         UpdateDisplay()
@@ -47,7 +47,7 @@ Public Class ucGroupPay
     Private Sub LoadRestrictionsCombo()
         Dim item As Infragistics.Win.ValueListItem
         Dim res As Restriction
-        _Restrictions.DBFind(libLockdown.RestrictionList.DBFindEnum.DBFindAll, 0)
+        _Restrictions.DBFind(libLockdown.RestrictionList.DBFindEnum.All, 0)
         _Restrictions.ActivateFilter(Filter:="", Sort:="Name ASC", RowState:=DataViewRowState.CurrentRows)
         For Each res In _Restrictions
             If res.TransactionalRestriction Then
@@ -135,7 +135,7 @@ Public Class ucGroupPay
 
                     ' If the configured group fund cannot be found, the throw lands in the Catch
                     ' below, so nothing is posted or printed.
-                    entFunds.DBFind(True, FinancialEntityList.DBFindEnum.FindByEntityID, GlobalSettings.UserOptions.ReleaseGroupFundEntityID(""))
+                    entFunds.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, GlobalSettings.UserOptions.ReleaseGroupFundEntityID(""))
                     If entFunds.Count < 1 Then Throw New Exception("Could not locate collection fund.")
                     ' Sorts the list by last name before it is handed to GroupPayInternal.
                     Residents.ActivateFilter("", "LastName ASC", DataViewRowState.CurrentRows)

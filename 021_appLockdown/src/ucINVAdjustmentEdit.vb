@@ -35,7 +35,7 @@ Public Class ucINVAdjustmentEdit
 
         DisplayAdjustmentReasonCodes()
         DisplayReasons()
-        _KitProducts.DBFind(KitProductsList.DBFindEnum.dbfAll)
+        _KitProducts.DBFind(KitProductsList.DBFindEnum.All)
         txtSearch.Focus()
     End Sub
 
@@ -110,7 +110,7 @@ Public Class ucINVAdjustmentEdit
 
         Reason = New ValueListItem
         Reason.DisplayText = "Receipt to Stock"
-        Reason.DataValue = Transaction.InventoryAdjustReasonCodeEnum.iarcReceiptToStock
+        Reason.DataValue = Transaction.InventoryAdjustReasonCodeEnum.ReceiptToStock
         cmbAdjustmentReasonCode.Items.Add(Reason)
 
         ' set to default value
@@ -161,7 +161,7 @@ Public Class ucINVAdjustmentEdit
             End If
             If ivp.IsOnsiteItem And GlobalSettings.InventoryLocations.Count = 1 Then
                 If _OnsitePrices IsNot Nothing Then
-                    Onsite = _OnsitePrices.Find(ProductPriceList.FindEnum.dbfByProductID, Prd.ProductID)
+                    Onsite = _OnsitePrices.Find(ProductPriceList.FindEnum.ByProductID, Prd.ProductID)
                     If Onsite IsNot Nothing Then
                         If Onsite.IsActive = False Then
                             e.Row.Hidden = True
@@ -174,7 +174,7 @@ Public Class ucINVAdjustmentEdit
                 If ivp.Vendor1ID > 0 Then
                     Vend = _Vendors.Find(ivp.Vendor1ID)
                     If Vend IsNot Nothing Then
-                        VndPrd = _VendorProducts.Find(VendorProductList.FindByTwoEnum.dbfByVendorIDAndProductID, ivp.Vendor1ID, Prd.ProductID, True)
+                        VndPrd = _VendorProducts.Find(VendorProductList.FindByTwoEnum.ByVendorIDProductID, ivp.Vendor1ID, Prd.ProductID, True)
                         If VndPrd Is Nothing Then
                             e.Row.Cells("CaseQty").Value = 0
                         Else
@@ -656,15 +656,15 @@ NextIteration:
                 If OnsiteCust IsNot Nothing Then
                     OnsitePriceList = OnsiteCust.GetPricelist()
                     If OnsitePriceList IsNot Nothing Then
-                        _OnsitePrices.DBFind(ProductPriceList.DBFindEnum.dbfPriceListID, OnsitePriceList.PriceListID)
+                        _OnsitePrices.DBFind(ProductPriceList.DBFindEnum.ByPriceListID, OnsitePriceList.PriceListID)
                     End If
                 End If
             Catch ex As Exception
                 ' probably table doesn't exist
             End Try
 
-            _VendorProducts.DBFind(VendorProductList.DBFindEnum.dbfAll, 0)
-            _Vendors.DBFind(True, FinancialEntityList.DBFindEnum.dbfGroup, FinancialEntity.EntityGroupEnum.egVendor)
+            _VendorProducts.DBFind(VendorProductList.DBFindEnum.All, 0)
+            _Vendors.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Vendor)
 
             _InventoryProducts.DBFind(True, InventoryProductList.DBFindEnum.dbfByInventory, _Inventory.InventoryID)
             Call DisplayProducts()
@@ -722,7 +722,7 @@ NextIteration:
         Dim Detail As InventoryDetail
 
         For Each Row In gridDetails.Rows
-            Detail = Details.Find(InventoryDetailList.FindEnum.dbfByOrderCode, Row.Cells("OrderCode").Value)
+            Detail = Details.Find(InventoryDetailList.FindEnum.ByOrderCode, Row.Cells("OrderCode").Value)
             If Detail Is Nothing = False Then
                 Row.Cells("QtyAdjust").Value = Detail.UnitsReceived
                 If cmbReason.SelectedItem.DataValue = Transaction.InventoryAdjustType.iatIncBeg Then

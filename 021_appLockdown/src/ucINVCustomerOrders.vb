@@ -17,7 +17,7 @@ Public Class ucINVCustomerOrders
     Public Sub Start()
         _ShowFinalized = False
         lblShowFinalized.Text = "Show Finalized"
-        _Customers.DBFind(True, FinancialEntityList.DBFindEnum.GetAllByGroup, FinancialEntity.EntityGroupEnum.Customer)
+        _Customers.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Customer)
         _Customers.ActivateFilter("IsActive=1", "Name ASC", DataViewRowState.CurrentRows)
         cmbCustomer.Items.Clear()
         For Each customer As FinancialEntity In _Customers

@@ -39,7 +39,7 @@ Public Class ucINVCustomers
         If _ShowInactive Then
             Me.Customers.DBFind(True, FinancialEntityList.DBFindEnum.All, FinancialEntity.EntityGroupEnum.Customer, bFilter)
         Else
-            Me.Customers.DBFind(True, FinancialEntityList.DBFindEnum.Active, FinancialEntity.EntityGroupEnum.Customer, bFilter)
+            Me.Customers.DBFind(True, FinancialEntityList.DBFindEnum.AllActive, FinancialEntity.EntityGroupEnum.Customer, bFilter)
         End If
 
         ' Shows current rows sorted by Name.
@@ -131,7 +131,7 @@ Public Class ucINVCustomers
                 Dim cl As New FinancialEntityList
                 ' Reads the customer again from the database by ID instead of using the loaded
                 ' list.
-                cl.DBFind(True, FinancialEntityList.DBFindEnum.FindByID, gridCustomers.Selected.Rows(0).Cells("EntityID").Value)
+                cl.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, gridCustomers.Selected.Rows(0).Cells("EntityID").Value)
                 If cl.Count > 0 Then
                     Dim strExportFolder As String
                     strExportFolder = System.IO.Path.Combine(cl(0).GetCustomerIOPath(True), GlobalSettings.UserOptions.CustomerProductExportFileName)
@@ -147,7 +147,7 @@ Public Class ucINVCustomers
                     Dim machines As New VendingMachineList
                     ' The vending file is sent only if the customer has at least one machine; a
                     ' missing product file does not stop this send.
-                    machines.DBFind(True, VendingMachineList.DBFindEnum.FindByCustomerId, cl(0).EntityID)
+                    machines.DBFind(True, VendingMachineList.DBFindEnum.ByCustomerID, cl(0).EntityID)
                     If machines.Count > 0 Then
                         Dim strExportFolder2 As String
                         strExportFolder2 = System.IO.Path.Combine(cl(0).GetCustomerIOPath(True), GlobalSettings.UserOptions.CustomerVendingMachineExportFileName)
@@ -174,7 +174,7 @@ Public Class ucINVCustomers
     Private Sub lblPrintMenu_Click(sender As Object, e As EventArgs) Handles lblPrintMenu.Click
         If gridCustomers.Selected.Rows.Count > 0 Then
             Dim cl As New FinancialEntityList
-            cl.DBFind(True, FinancialEntityList.DBFindEnum.FindByID, gridCustomers.Selected.Rows(0).Cells("EntityID").Value)
+            cl.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, gridCustomers.Selected.Rows(0).Cells("EntityID").Value)
 
             Dim p As PriceList = cl(0).GetPricelist
             If p Is Nothing = False Then

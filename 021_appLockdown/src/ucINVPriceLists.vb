@@ -40,7 +40,7 @@ Public Class ucINVPriceLists
     ''' </summary>
     Public Sub Start()
 
-        _Users.DBFind(UserList.DBFindEnum.GetAll, 0)
+        _Users.DBFind(UserList.DBFindEnum.AllUsers, 0)
 
         LoadPriceLists()
 
@@ -55,7 +55,7 @@ Public Class ucINVPriceLists
         ' and DBFind decides what they get.
         If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.PricelistFullAccess) Then GetAll = True
 
-        PriceLists.DBFind(PriceListList.DBFindEnum.GetAll, 0, GetAll)
+        PriceLists.DBFind(PriceListList.DBFindEnum.All, 0, GetAll)
         ' An empty filter with CurrentRows shows every row except deleted ones, sorted by name A
         ' to Z.
         PriceLists.ActivateFilter("", "Name ASC", DataViewRowState.CurrentRows)
@@ -268,9 +268,9 @@ Public Class ucINVPriceLists
                     ' Customers whose main pricelist is this one get their prices, vending
                     ' machines and credit reasons exported. Their IDs go into feids so the machine
                     ' pass below does not export them twice.
-                    cds.DBFind(CustomerDetailList.DBFindEnum.PriceListID, PL.PriceListID)
+                    cds.DBFind(CustomerDetailList.DBFindEnum.ByPriceListID, PL.PriceListID)
                     For Each cd In cds
-                        allFE.DBFind(True, FinancialEntityList.DBFindEnum.FinancialEntityID, cd.EntityID)
+                        allFE.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, cd.EntityID)
                         If allFE.Count > 0 Then
                             Dim FE As FinancialEntity = allFE(0)
                             FE.ExportCustomerPriceList()
@@ -287,7 +287,7 @@ Public Class ucINVPriceLists
                     ' can still be exported below.
                     cds.DBFind(CustomerDetailList.DBFindEnum.VendorPriceListID, PL.PriceListID)
                     For Each cd In cds
-                        allFE.DBFind(True, FinancialEntityList.DBFindEnum.FinancialEntityID, cd.EntityID)
+                        allFE.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, cd.EntityID)
                         If allFE.Count > 0 Then
                             Dim FE As FinancialEntity = allFE(0)
                             FE.ExportCustomerVendorProducts()
@@ -303,7 +303,7 @@ Public Class ucINVPriceLists
                         ' This skips customers already exported. Adding the ID after export means
                         ' a customer with several machines on this list is exported once.
                         If (From int As Integer In feids Where int = VM.CustomerID).Count = 0 Then
-                            allFE.DBFind(True, FinancialEntityList.DBFindEnum.FinancialEntityID, VM.CustomerID)
+                            allFE.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, VM.CustomerID)
                             If allFE.Count > 0 Then
                                 Dim FE As FinancialEntity = allFE(0)
                                 FE.ExportCustomerVendingMachines()

@@ -116,7 +116,7 @@ Public Class ucINVProducts
     Private Sub DisplayEditProduct(ByRef Product As Product, ByVal Multiple As Boolean)
         Dim Screen As New frmINVProductEdit
         Dim FEs As New FinancialEntityList
-        FEs.DBFind(True, FinancialEntityList.DBFindEnum.GetAllByGroup, FinancialEntity.EntityGroupEnum.Inventory)
+        FEs.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory)
         If FEs.Count = 0 Then
             Throw New System.Exception("Could not find default inventory")
         End If
@@ -137,7 +137,7 @@ Public Class ucINVProducts
         End If
 
         If gridProducts.Selected.Rows.Count > 0 Then
-            DisplayEditProduct(Products.Find(ProductList.FindEnum.ProductID, CLng(gridProducts.Selected.Rows(0).Cells("ProductID").Text)), False)
+            DisplayEditProduct(Products.Find(ProductList.FindEnum.ByProductID, CLng(gridProducts.Selected.Rows(0).Cells("ProductID").Text)), False)
         End If
     End Sub
 

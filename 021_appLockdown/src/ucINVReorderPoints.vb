@@ -14,7 +14,7 @@ Public Class ucINVReorderPoints
 
     Public Sub Start()
         Dim inventories As New FinancialEntityList
-        inventories.DBFind(True, FinancialEntityList.DBFindEnum.GetAllByGroup, FinancialEntity.EntityGroupEnum.Inventory)
+        inventories.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory)
         cmbInventory.Items.Clear()
         For Each inv As FinancialEntity In inventories
             cmbInventory.Items.Add(inv, inv.DisplayName)

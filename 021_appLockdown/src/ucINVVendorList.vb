@@ -36,7 +36,7 @@ Public Class ucINVVendorList
     End Sub
 
     Public Function LoadVendors()
-        Vendors.DBFind(True, FinancialEntityList.DBFindEnum.ByEntityGroup, FinancialEntity.EntityGroupEnum.Vendor)
+        Vendors.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Vendor)
         Vendors.ActivateFilter("", "Name ASC", DataViewRowState.CurrentRows)
         BindVendorGrid()
     End Function

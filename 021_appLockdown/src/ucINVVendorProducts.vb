@@ -48,7 +48,7 @@ Public Class ucINVVendorProducts
 
     Private Function LoadVendors()
         ' Load the Vendors List
-        _Vendors.DBFind(True, FinancialEntityList.DBFindEnum.Find_PositiveInventoryAdjustments, FinancialEntity.EntityGroupEnum.Vendors)
+        _Vendors.DBFind(True, FinancialEntityList.DBFindEnum.Find_PositiveInventoryAdjustments, FinancialEntity.EntityGroupEnum.Vendor)
         ' Only active vendors are offered, sorted by name.
         _Vendors.ActivateFilter("IsActive=1", "Name ASC", DataViewRowState.CurrentRows)
         If _Vendors.Count < 1 Then
@@ -100,7 +100,7 @@ Public Class ucINVVendorProducts
     End Function
 
     Public Function LoadProducts(Optional ByVal ProductID As Integer = Nothing)
-        _Products.DBFind(True, ProductList.DBFindEnum.FindAll, 0)
+        _Products.DBFind(True, ProductList.DBFindEnum.All, 0)
     End Function
 
     Private Function BindVendorProductGrid()
@@ -187,7 +187,7 @@ Public Class ucINVVendorProducts
             ' If the product being referenced isn't in the current list, 
             ' reload that list and check again.  A product could've been added 
             ' in another processing instance
-            _Products.DBFind(True, ProductList.DBFindEnum.FindAll, 0)
+            _Products.DBFind(True, ProductList.DBFindEnum.All, 0)
             product = _Products.Find(ProductList.FindEnum.ByProductID, e.Row.Cells("ProductID").Value)
             ' If the product is still missing after a fresh load, the screen closes.
             If product Is Nothing Then

@@ -221,7 +221,7 @@ Partial Public Class ucInmate
                 ElseIf myBond.DatePosted < Inmate.DateOpened Then
                     RemoveMe = True
                 Else
-                    bondDetail = Bonds.Details.Find(TransactionDetailList.FindEnum.TransactionID, myBond.TransactionID)
+                    bondDetail = Bonds.Details.Find(TransactionDetailList.FindEnum.ByTransactionID, myBond.TransactionID)
                     If bondDetail IsNot Nothing Then
                         If bondDetail.BondStatus = BondStatuses.Complete Then
                             RemoveMe = True
@@ -448,7 +448,7 @@ Partial Public Class ucInmate
             Dim FindPropGroup As String = lblView.Text.Substring(6, lblView.Text.Length - 6)
             Dim FoundGroup As PropertyGroup = _PropertyGroupList.Find(FindPropGroup)
             If FoundGroup IsNot Nothing Then
-                res.DBFind(True, ResidentPropertyList.DBFindEnum.ByGroupIDAndEntityID, FoundGroup.PropertyGroupID, _Inmate.EntityID, 0)
+                res.DBFind(True, ResidentPropertyList.DBFindEnum.ByGroupAndEntityID, FoundGroup.PropertyGroupID, _Inmate.EntityID, 0)
             End If
         End If
         ' Sorting by GUIDReference keeps items from the same batch next to each other.
@@ -488,7 +488,7 @@ Partial Public Class ucInmate
         ' The grid is cleared before the database query, so old rows are not left showing while it
         ' runs.
         gridPayments.DataSource = New AutoTransactionList
-        recurs.DBFind(AutoTransactionList.DBFindEnum.DBFindByEntityID, Me.Inmate.EntityID)
+        recurs.DBFind(AutoTransactionList.DBFindEnum.ByEntityID, Me.Inmate.EntityID)
         gridPayments.DataSource = recurs
 
     End Sub
@@ -503,7 +503,7 @@ Partial Public Class ucInmate
                 recurring.DBFind(AutoTransactionList.DBFindEnum.DBFindByPrimaryKey, CLng(gridPayments.Selected.Rows(0).Cells("AutoTransactionID").Text))
                 If recurring.Count > 0 Then
                     Dim EditTrigger As AutoTransaction = recurring(0)
-                    If GlobalSettings.CurrentFacility.FacilityID = EditTrigger.FacilityID Or GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.AdminUser) Then
+                    If GlobalSettings.CurrentFacility.FacilityID = EditTrigger.FacilityID Or GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.IsAdmin) Then
                         DisableRecurringTransaction.AutoTransaction = EditTrigger
                         ' The changes are written to the database only when the dialog returns OK.
                         ' A cancelled edit is not saved.
@@ -534,7 +534,7 @@ Partial Public Class ucInmate
                     Dim DisableTrigger As AutoTransaction = recurring(0)
                     ' The same facility-or-administrator rule as editing applies here. Disabling
                     ' sets IsActive to False and keeps the record.
-                    If GlobalSettings.CurrentFacility.FacilityID = DisableTrigger.FacilityID Or GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.AdminUser) Then
+                    If GlobalSettings.CurrentFacility.FacilityID = DisableTrigger.FacilityID Or GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.IsAdmin) Then
                         DisableTrigger.IsActive = False
                         DisableTrigger.DBUpdate()
                         Call DisplayPayments()

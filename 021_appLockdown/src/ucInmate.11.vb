@@ -140,7 +140,7 @@ Partial Public Class ucInmate
 
                 Dim EntityList As New libLockdown.FinancialEntityList
                 Dim Inventory As FinancialEntity
-                EntityList.DBFind(True, FinancialEntityList.DBFindEnum.dbFindByGroupID, libLockdown.FinancialEntity.EntityGroupEnum.egINV, True)
+                EntityList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, libLockdown.FinancialEntity.EntityGroupEnum.Inventory, True)
                 ' A single inventory entity is used without asking. Otherwise the user picks one,
                 ' and cancelling ends the return before anything is written.
                 If EntityList.Count = 1 Then
@@ -324,7 +324,7 @@ Partial Public Class ucInmate
         Dim loc3 As libLockdown.Location
         Dim LocationList As New libLockdown.LocationList
         LocationList.DBFind(True, libLockdown.LocationList.DBFindEnum.DBFindByHierarchy, 0)
-        LocationList.ActivateFilter("Type = " & libLockdown.Location.LocationTypes.letProperty)
+        LocationList.ActivateFilter("Type = " & libLockdown.Location.LocationType.letProperty)
         cmbLoc3.Items.Clear()
         For Each loc3 In LocationList
             cmbLoc3.Items.Add(loc3.Name)
@@ -349,53 +349,53 @@ Partial Public Class ucInmate
                 If HasDebtLetter2InVicinityReports Then
                     _DebtLetterMode = FinancialEntity.DebtLetterTypes.dtmLetter2
                 ElseIf HasPaymentPlansRunning Then
-                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.dtmMissedPayment
+                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.MissedPayment
                 ElseIf HasEMOn Then
-                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.dtmElectronicMonitoring
+                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.ElectronicMonitoring
                 ElseIf HasSupervision Then
-                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.dtmSupervision
+                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.Supervision
                 End If
             Case libLockdown.FinancialEntity.DebtLetterTypes.dtmLetter2
                 If HasDebtLetter3InVicinityReports Then
                     _DebtLetterMode = FinancialEntity.DebtLetterTypes.dtmLetter3
                 ElseIf HasPaymentPlansRunning Then
-                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.dtmMissedPayment
+                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.MissedPayment
                 ElseIf HasEMOn Then
-                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.dtmElectronicMonitoring
+                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.ElectronicMonitoring
                 ElseIf HasSupervision Then
-                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.dtmSupervision
+                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.Supervision
                 Else
                     _DebtLetterMode = FinancialEntity.DebtLetterTypes.dtmLetter1
                 End If
             Case libLockdown.FinancialEntity.DebtLetterTypes.dtmLetter3
                 If HasPaymentPlansRunning Then
-                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.dtmMissedPayment
+                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.MissedPayment
                 ElseIf HasEMOn Then
-                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.dtmElectronicMonitoring
+                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.ElectronicMonitoring
                 ElseIf HasSupervision Then
-                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.dtmSupervision
+                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.Supervision
                 Else
                     _DebtLetterMode = FinancialEntity.DebtLetterTypes.dtmLetter1
                 End If
-            Case libLockdown.FinancialEntity.DebtLetterTypes.dtmMissedPayment
+            Case libLockdown.FinancialEntity.DebtLetterTypes.MissedPayment
                 If HasEMOn Then
-                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.dtmElectronicMonitoring
+                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.ElectronicMonitoring
                 ElseIf HasSupervision Then
-                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.dtmSupervision
+                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.Supervision
                 ElseIf HasDebtLetter1InVicinityReports Then
                     _DebtLetterMode = FinancialEntity.DebtLetterTypes.dtmLetter1 ' coming back full circle to Debtletter1
                 End If
-            Case libLockdown.FinancialEntity.DebtLetterTypes.dtmElectronicMonitoring
+            Case libLockdown.FinancialEntity.DebtLetterTypes.ElectronicMonitoring
                 If HasSupervision Then
-                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.dtmSupervision
+                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.Supervision
                 ElseIf HasDebtLetter1InVicinityReports Then
                     _DebtLetterMode = FinancialEntity.DebtLetterTypes.dtmLetter1 ' coming back full circle to Debtletter1
                 End If
-            Case libLockdown.FinancialEntity.DebtLetterTypes.dtmSupervision
+            Case libLockdown.FinancialEntity.DebtLetterTypes.Supervision
                 If HasDebtLetter1InVicinityReports Then
                     _DebtLetterMode = FinancialEntity.DebtLetterTypes.dtmLetter1
                 ElseIf HasEMOn Then
-                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.dtmElectronicMonitoring
+                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.ElectronicMonitoring
                 End If
         End Select
 
@@ -406,11 +406,11 @@ Partial Public Class ucInmate
                 lblDebtLetterMode.Text = "2nd Letter"
             Case libLockdown.FinancialEntity.DebtLetterTypes.dtmLetter3
                 lblDebtLetterMode.Text = "3rd Letter"
-            Case libLockdown.FinancialEntity.DebtLetterTypes.dtmMissedPayment
+            Case libLockdown.FinancialEntity.DebtLetterTypes.MissedPayment
                 lblDebtLetterMode.Text = "Missed Payment"
-            Case libLockdown.FinancialEntity.DebtLetterTypes.dtmElectronicMonitoring
+            Case libLockdown.FinancialEntity.DebtLetterTypes.ElectronicMonitoring
                 lblDebtLetterMode.Text = "EM Letter"
-            Case libLockdown.FinancialEntity.DebtLetterTypes.dtmSupervision
+            Case libLockdown.FinancialEntity.DebtLetterTypes.Supervision
                 lblDebtLetterMode.Text = "Supervision"
         End Select
     End Sub
@@ -476,7 +476,7 @@ Partial Public Class ucInmate
         Dim dsLoc As DataSet
         Dim row As DataRow
 
-        dsLoc = libLockdown.FinancialEntityList.DBLoadDS(libLockdown.FinancialEntityList.DBLoadEnum.dbLoadByJurisdiction)
+        dsLoc = libLockdown.FinancialEntityList.DBLoadDS(libLockdown.FinancialEntityList.DBLoadEnum.Jurisdiction)
 
         cmbJurisdiction.Items.Clear()
         For Each row In dsLoc.Tables(0).Rows
@@ -494,7 +494,7 @@ Partial Public Class ucInmate
         Dim dsLoc As DataSet
         Dim row As DataRow
 
-        dsLoc = libLockdown.FinancialEntityList.DBLoadDS(libLockdown.FinancialEntityList.DBLoadEnum.dbLoadByEMType)
+        dsLoc = libLockdown.FinancialEntityList.DBLoadDS(libLockdown.FinancialEntityList.DBLoadEnum.EMType)
 
         cmbEMType.Items.Clear()
         For Each row In dsLoc.Tables(0).Rows

@@ -114,7 +114,7 @@ Partial Public Class ucInmate
                 Dim oContact As Contact
 
                 'Get contact info
-                oContacts.DBFind(ContactList.DBFindEnum.dbByEntityID, Me._Inmate.EntityID)
+                oContacts.DBFind(ContactList.DBFindEnum.ByEntityID, Me._Inmate.EntityID)
 
                 ' Only the first contact on file is reused. A new one is made when none exist.
                 If oContacts.Count > 0 Then

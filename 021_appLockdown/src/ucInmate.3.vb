@@ -228,7 +228,7 @@ Partial Public Class ucInmate
         If hasLetter1 Then
             _DebtLetterMode = FinancialEntity.DebtLetterTypes.Letter1
         ElseIf hasElectronicMonitoring Then
-            _DebtLetterMode = FinancialEntity.DebtLetterTypes.ElectronicMonitoringLetter
+            _DebtLetterMode = FinancialEntity.DebtLetterTypes.ElectronicMonitoring
             lblDebtLetterMode.Text = "EM Letter"
         End If
 

@@ -172,7 +172,7 @@ Partial Public Class ucInmate
             UltraExplorerBar1.Groups("Transactions").Items("Close").Visible = False
         End If
 
-        If Not objCurrentUser.IsAllowed(User.UserAccessFlag.Check) Then
+        If Not objCurrentUser.IsAllowed(User.UserAccessFlag.Checks) Then
             UltraExplorerBar1.Groups("Transactions").Items("Write Checks").Visible = False
         End If
 
@@ -251,7 +251,7 @@ Partial Public Class ucInmate
             UltraExplorerBar1.Groups("Bond Tasks").Items("Bond Payment").Visible = False
             UltraExplorerBar1.Groups("Bond Tasks").Items("Bondsman Pay").Visible = False
         End If
-        If Not objCurrentUser.IsAllowed(User.UserAccessFlag.BondRefund) Then
+        If Not objCurrentUser.IsAllowed(User.UserAccessFlag.BondRefunds) Then
             UltraExplorerBar1.Groups("Bond Tasks").Items("Refund").Visible = False
             UltraExplorerBar1.Groups("Bond Tasks").Items("Forfeit").Visible = False
         End If

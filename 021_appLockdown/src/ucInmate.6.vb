@@ -390,7 +390,7 @@ Partial Public Class ucInmate
 
         NewItem = New Infragistics.Win.ValueListItem
         NewItem.DisplayText = "Native American"
-        NewItem.DataValue = FinancialEntity.EthnicGroupEnum.NativeAmerican
+        NewItem.DataValue = FinancialEntity.EthnicGroupEnum.Native_American
         cmbEthnic.Items.Add(NewItem)
 
         NewItem = New Infragistics.Win.ValueListItem
@@ -425,7 +425,7 @@ Partial Public Class ucInmate
 
         NewItem = New Infragistics.Win.ValueListItem
         NewItem.DisplayText = "Pacific Islander"
-        NewItem.DataValue = FinancialEntity.EthnicGroupEnum.PacificIslander
+        NewItem.DataValue = FinancialEntity.EthnicGroupEnum.Pacific_Islander
         cmbEthnic.Items.Add(NewItem)
 
         ' Clearing the items drops the selection, so the current resident's group is selected
@@ -568,7 +568,7 @@ Partial Public Class ucInmate
                 Else
                     ' With booking-ID search on there is no length check. The user confirms
                     ' instead, and needs both eEditBookingID and the resident secure action.
-                    If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.eEditBookingID) _
+                    If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.EditBookingIDs) _
                     AndAlso GlobalSettings.CurrentUser.IsAllowed(FinancialEntity.SecureAction) Then
                         ResponseResult = MsgBox("Resident Not Found. Add as new Resident ID?", MsgBoxStyle.YesNoCancel, "Resident Not Found")
                         ' Cancel is handled the same as No, and the find box is cleared as well.

@@ -80,8 +80,8 @@ Partial Public Class ucInmate
                         ' The lookup is limited to the primary resident restriction. No match
                         ' means the resident is outside the user's facility, and nothing else is
                         ' attempted.
-                        rl.dbfind(RestrictionList.DBFindEnum.ID, Globals.GlobalSettings.UserOptions.PrimaryResidentRestriction)
-                        residentList.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.ID, Inmate.EntityID, Nothing, Nothing, rl)
+                        rl.dbfind(RestrictionList.DBFindEnum.ByID, Globals.GlobalSettings.UserOptions.PrimaryResidentRestriction)
+                        residentList.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.EntityID, Inmate.EntityID, Nothing, Nothing, rl)
                         If residentList.Count = 0 Then
                             MessageBox.Show("This resident is not in your facility.  Contact a user at that facility, or an administrator to release this resident.")
                         Else
@@ -281,7 +281,7 @@ Partial Public Class ucInmate
 
                                             ' Release property
                                             Dim groups As New PropertyGroupList
-                                            groups.DBFind(PropertyGroupList.DBFindEnum.IDList, proplist.BuildIDList)
+                                            groups.DBFind(PropertyGroupList.DBFindEnum.ByIDList, proplist.BuildIDList)
                                             Dim sbIventoryTrackedGroups As New System.Text.StringBuilder
                                             For Each grp As PropertyGroup In groups
                                                 If grp.IsInventoryTracked Then
@@ -449,8 +449,8 @@ Partial Public Class ucInmate
                         Transaction._ReleaseInProgress = True
                         Dim inmateList As New FinancialEntityList()
                         Dim rl As New RestrictionList()
-                        rl.dbfind(RestrictionList.DBFindEnum.ID, Globals.GlobalSettings.UserOptions.PrimaryResidentRestriction)
-                        inmateList.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.ID, Inmate.EntityID, Nothing, Nothing, rl)
+                        rl.dbfind(RestrictionList.DBFindEnum.ByID, Globals.GlobalSettings.UserOptions.PrimaryResidentRestriction)
+                        inmateList.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.EntityID, Inmate.EntityID, Nothing, Nothing, rl)
                         If inmateList.Count = 0 Then
                             MessageBox.Show("This resident is not in your facility.  Contact a user at that facility, or an administrator to release this resident.")
                         Else
@@ -529,7 +529,7 @@ Partial Public Class ucInmate
                                     If Globals.GlobalSettings.UserOptions.DebtLetterAtRelease AndAlso _Inmate.GetTotalDebt > 0 Then
                                         Try
                                             Dim fl As New FinancialEntityList
-                                            fl.DBFind(True, FinancialEntityList.DBFindEnum.ID, _Inmate.EntityID)
+                                            fl.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _Inmate.EntityID)
                                             RunDebtLetterReport(ViewPrintEnum.Print, fl)
                                         Catch ex As Exception
                                             MsgBox("Error printing debt letter." & vbCrLf & ex.Message)
@@ -608,12 +608,12 @@ Partial Public Class ucInmate
                         If UcTransactionList1.SelectedTransaction Is Nothing Then
                             MsgBox("Select a payroll payment to view the pay stub.")
                         Else
-                            trList.DBFind(True, TransactionList.DBFindEnum.ID, UcTransactionList1.SelectedTransaction.TransactionID)
+                            trList.DBFind(True, TransactionList.DBFindEnum.TransactionByID, UcTransactionList1.SelectedTransaction.TransactionID)
                             ' Several selected rows are rejected, even though only the first
                             ' transaction was looked up.
                             If UcTransactionList1.gridTransactions.Selected.Rows.Count > 1 Then
                                 MsgBox("Select a single payroll transaction to view a pay stub.")
-                            ElseIf trList(0).Type <> Transaction.TransactionTypeEnum.DepositBill Or trList(0).BillType <> Transaction.BillTypeEnum.Payroll_Paycheck Then
+                            ElseIf trList(0).Type <> Transaction.TransactionType.DepositBill Or trList(0).BillType <> Transaction.BillTypeEnum.Payroll_Paycheck Then
                                 MsgBox("You must select a payroll payment to view a pay stub")
                             Else
                                 RunPayStubReport(ViewPrintEnum.View, trList)
@@ -630,8 +630,8 @@ Partial Public Class ucInmate
                         If UcTransactionList1.SelectedTransaction Is Nothing Then
                             MsgBox("First click on the debt transfer transaction you want to export.")
                         Else
-                            trList.DBFind(True, TransactionList.DBFindEnum.ID, UcTransactionList1.SelectedTransaction.TransactionID)
-                            If trList(0).Type <> Transaction.TransactionTypeEnum.DebtTransfer Then
+                            trList.DBFind(True, TransactionList.DBFindEnum.TransactionByID, UcTransactionList1.SelectedTransaction.TransactionID)
+                            If trList(0).Type <> Transaction.TransactionType.DebtTransfer Then
                                 MsgBox("You must select a debt transfer transaction to export to the collection agency.")
                             End If
                         End If
@@ -765,7 +765,7 @@ Partial Public Class ucInmate
                                 Dim fl As New FinancialEntityList
                                 Dim invd As New InvoiceDetailList
 
-                                fl.DBFind(False, FinancialEntityList.DBFindEnum.ID, _Inmate.EntityID)
+                                fl.DBFind(False, FinancialEntityList.DBFindEnum.EntityID, _Inmate.EntityID)
                                 invd.DBFind(True, InvoiceDetailList.DBFindEnum.ParentID, UcOrderList1.SelectedInvoice.InvoiceID)
 
                                 RunPrintInvoiceReceipts(ViewPrintEnum.Print, modReports.SortOrder.ByID, UcOrderList1.SelectedInvoice, fl, invd)
@@ -789,7 +789,7 @@ Partial Public Class ucInmate
                                     If UcTransactionList1.gridTransactions.Selected.Rows.Count > 1 Then
                                         MsgBox("Select a single hold transaction.")
                                     Else
-                                        If UcTransactionList1.SelectedTransaction.Type <> Transaction.TransactionTypeEnum.InvoiceHold Then
+                                        If UcTransactionList1.SelectedTransaction.Type <> Transaction.TransactionType.InvoiceHold Then
                                             MsgBox("Only Hold transactions can be released this way.", MsgBoxStyle.Exclamation)
                                         Else
                                             ' ReleaseHold returns the ID of the release
@@ -808,7 +808,7 @@ Partial Public Class ucInmate
                                     Dim TransactionList1 As New TransactionList
                                     ' The hold is reloaded from the database using the first
                                     ' selected row's ID.
-                                    TransactionList1.DBFind(True, TransactionList.DBFindEnum.ID, gridHolds.Selected.Rows(0).Cells("TransactionID").Value)
+                                    TransactionList1.DBFind(True, TransactionList.DBFindEnum.TransactionByID, gridHolds.Selected.Rows(0).Cells("TransactionID").Value)
                                     If TransactionList1.Count = 0 Then
                                         MessageBox.Show("Couldn't find the selected transaction in the database.", "Error")
                                     Else
@@ -858,7 +858,7 @@ Partial Public Class ucInmate
                             MessageBox.Show("Please select a transaction.", "Lockdown")
                         ElseIf UcTransactionList1.gridTransactions.Selected.Rows.Count > 1 Then
                             MsgBox("Please select a single transaction.")
-                        ElseIf UcTransactionList1.SelectedTransaction.Type <> Transaction.TransactionTypeEnum.DepositCash And (UcTransactionList1.SelectedTransaction.Type = Transaction.TransactionTypeEnum.DepositBill And UcTransactionList1.SelectedTransaction.BillType <> Transaction.BillTypeEnum.TransferSSACombo) Then
+                        ElseIf UcTransactionList1.SelectedTransaction.Type <> Transaction.TransactionType.DepositCash And (UcTransactionList1.SelectedTransaction.Type = Transaction.TransactionType.DepositBill And UcTransactionList1.SelectedTransaction.BillType <> Transaction.BillTypeEnum.TransferSSACombo) Then
                             MessageBox.Show("Please select an Add transaction to export.")
                         Else
 
@@ -972,7 +972,7 @@ Partial Public Class ucInmate
                                         For Each row As UltraGridRow In gridDebt.Selected.Rows
                                             Dim bills As New TransactionList
                                             Dim feeAmount As Long = 0
-                                            bills.DBFind(True, TransactionList.DBFindEnum.ID, row.Cells("TransactionID").Value)
+                                            bills.DBFind(True, TransactionList.DBFindEnum.TransactionByID, row.Cells("TransactionID").Value)
                                             If bills.Count > 0 Then
                                                 Dim bill As Transaction = bills(0)
                                                 If Not amountLeft > 0 Then
@@ -999,14 +999,14 @@ Partial Public Class ucInmate
                             If gridPayments.Selected.Rows.Count = 1 Then
                                 Dim row As UltraGridRow = gridPayments.Selected.Rows(0)
                                 Dim autoList As New AutoTransactionList
-                                autoList.DBFind(AutoTransactionList.DBFindEnum.ID, row.Cells("AutoTransactionID").Value)
+                                autoList.DBFind(AutoTransactionList.DBFindEnum.ByID, row.Cells("AutoTransactionID").Value)
                                 If autoList.Count = 0 Then
                                     MessageBox.Show("Could not find the selected transaction.")
                                 Else
                                     Dim autoTrn As AutoTransaction = autoList(0)
                                     ' Extra payments are allowed only on active schedules of type
                                     ' TotalAmount.
-                                    If autoTrn.ProcessingMethod <> AutoTransaction.ProcessingMethods.TotalAmount Then
+                                    If autoTrn.ProcessingMethod <> AutoTransaction.ProcessingMethods.ByTotalAmount Then
                                         MessageBox.Show("Extra Payments can only be made on scheduled payments of type Total Amount.")
                                     ElseIf Not autoTrn.IsActive Then
                                         MessageBox.Show("You cannot make payments on a disabled transaction.")
@@ -1095,7 +1095,7 @@ Partial Public Class ucInmate
                                             For Each row As UltraGridRow In gridDebt.Selected.Rows
                                                 Dim bills As New TransactionList
                                                 Dim feeAmount As Long = 0
-                                                bills.DBFind(True, TransactionList.DBFindEnum.ID, row.Cells("TransactionID").Value)
+                                                bills.DBFind(True, TransactionList.DBFindEnum.TransactionByID, row.Cells("TransactionID").Value)
                                                 If bills.Count > 0 Then
                                                     Dim bill As Transaction = bills(0)
                                                     If Not holdTotal > 0 Then
@@ -1154,7 +1154,7 @@ Partial Public Class ucInmate
                         If gridPayments.Selected.Rows.Count = 1 Then
                             Dim row As UltraGridRow = gridPayments.Selected.Rows(0)
                             Dim autoList As New AutoTransactionList
-                            autoList.DBFind(AutoTransactionList.DBFindEnum.ID, row.Cells("AutoTransactionID").Value)
+                            autoList.DBFind(AutoTransactionList.DBFindEnum.ByID, row.Cells("AutoTransactionID").Value)
                             If autoList.Count = 0 Then
                                 MessageBox.Show("Could not find the selected transaction.")
                             Else
@@ -1206,13 +1206,13 @@ Partial Public Class ucInmate
                                 End While
                                 For Each row As UltraGridRow In gridDebt.Selected.Rows
                                     Dim bills As New TransactionList
-                                    bills.DBFind(True, TransactionList.DBFindEnum.ID, row.Cells("TransactionID").Value)
+                                    bills.DBFind(True, TransactionList.DBFindEnum.TransactionByID, row.Cells("TransactionID").Value)
                                     If bills.Count > 0 Then
                                         Dim bill As Transaction = bills(0)
                                         Dim funds As New FinancialEntityList
                                         ' The fund lookup is limited to funds the user can see. No
                                         ' match means no access, and the bill is skipped.
-                                        funds.DBFind(True, FinancialEntityList.DBFindEnum.ID, bill.SecEntityID, 0, True)
+                                        funds.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, bill.SecEntityID, 0, True)
                                         If funds.Count > 0 Then
                                             ' A failure on one bill is reported, and the loop goes
                                             ' on with the others.
@@ -1314,11 +1314,11 @@ Partial Public Class ucInmate
                                     Dim payAmount As Long = 0
                                     Dim feeAmount As Long = 0
                                     Dim bWindowReceipt As Boolean = False
-                                    bondList.DBFind(True, TransactionList.DBFindEnum.ID, row.Cells("TransactionID").Value)
+                                    bondList.DBFind(True, TransactionList.DBFindEnum.TransactionByID, row.Cells("TransactionID").Value)
                                     bondList.LoadDetailList()
                                     If bondList.Count > 0 Then
                                         Dim bond As Transaction = bondList(0)
-                                        Dim bondDetail As TransactionDetail = bondList.Details.Find(TransactionDetailList.FindEnum.TransactionID, bond.TransactionID)
+                                        Dim bondDetail As TransactionDetail = bondList.Details.Find(TransactionDetailList.FindEnum.ByTransactionID, bond.TransactionID)
                                         If Not bond.IsCleared And Not bond.IsVoided Then
                                             Dim availableBalance As Integer = 0
                                             ' IncludeSavingsOnBondPayoff widens the usable funds
@@ -1513,7 +1513,7 @@ Partial Public Class ucInmate
                                 For i As Integer = 0 To gridBonds.Selected.Rows.Count - 1
                                     Dim bond As Transaction = Bonds.Find(CLng(gridBonds.Selected.Rows(i).Cells("TransactionID").Value))
                                     If Bonds.Count > 0 Then
-                                        Dim bondDetail As TransactionDetail = Bonds.Details.Find(TransactionDetailList.FindEnum.TransactionID, bond.TransactionID)
+                                        Dim bondDetail As TransactionDetail = Bonds.Details.Find(TransactionDetailList.FindEnum.ByTransactionID, bond.TransactionID)
                                         If bondDetail.BondStatus = TransactionDetail.BondStatuses.Open AndAlso Not bond.IsVoided Then
                                             If answer = MsgBoxResult.Yes Then
                                                 If gridBonds.Selected.Rows.Count = 1 Then
@@ -1625,7 +1625,7 @@ Partial Public Class ucInmate
                             If bond Is Nothing Then Throw New Exception("Could not load bond from grid data source")
                             Dim refundDlg As New frmBondRefund
                             Dim bondList As New TransactionList
-                            bondList.DBFind(True, TransactionList.DBFindEnum.ID, gridBonds.Selected.Rows(0).Cells("TransactionID").Value)
+                            bondList.DBFind(True, TransactionList.DBFindEnum.TransactionByID, gridBonds.Selected.Rows(0).Cells("TransactionID").Value)
                             bondList.LoadDetailList()
                             If bondList.Count = 0 Then Throw New Exception("Could not load bond")
                             Dim sError As String
@@ -1650,7 +1650,7 @@ Partial Public Class ucInmate
                             If bond Is Nothing Then Throw New Exception("Could not load bond from grid data source")
                             Dim forfeitDlg As New frmBondRefund
                             Dim bondList As New TransactionList
-                            bondList.DBFind(True, TransactionList.DBFindEnum.ID, gridBonds.Selected.Rows(0).Cells("TransactionID").Value)
+                            bondList.DBFind(True, TransactionList.DBFindEnum.TransactionByID, gridBonds.Selected.Rows(0).Cells("TransactionID").Value)
                             bondList.LoadDetailList()
                             If bondList.Count = 0 Then Throw New Exception("Could not load bond")
                             Dim sError As String
@@ -1745,7 +1745,7 @@ Partial Public Class ucInmate
                         If Globals.GlobalSettings.UserOptions.CreditCardStoragePropertyGroupID > 0 Then
                             Dim cl As New ContactList
 
-                            cl.DBFind(ContactList.DBFindEnum.AllContactsForEntityOfType, _Inmate.EntityID, Contact.ContactType.PrimaryContact)
+                            cl.DBFind(ContactList.DBFindEnum.AllContactsForEntityOfType, _Inmate.EntityID, Contact.ContactType.Primary)
                             Dim card As New DepositorDetails
                             card.DOB = _Inmate.Birthday
                             card.SSN = _Inmate.SocialSecurityID
@@ -1927,7 +1927,7 @@ Partial Public Class ucInmate
                             trnDetail.DBFind(True, TransactionDetailList.DBFindEnum.ParentTransactionID, gridDebt.Selected.Rows(0).Cells("ParentTransactionID").Value)
 
                             While i < gridDebt.Selected.Rows.Count
-                                secondTripDetailArray.DBFind(False, TransactionList.DBFindEnum.ID, gridDebt.Selected.Rows(i).Cells("TransactionID").Value)
+                                secondTripDetailArray.DBFind(False, TransactionList.DBFindEnum.TransactionByID, gridDebt.Selected.Rows(i).Cells("TransactionID").Value)
                                 i = i + 1
                             End While
 
@@ -1977,7 +1977,7 @@ Partial Public Class ucInmate
                             If gridDebt.Selected.Rows.Count > 0 Then
                                 For Each row As UltraGridRow In gridDebt.Selected.Rows
                                     Dim trns As New TransactionList
-                                    trns.DBFind(True, TransactionList.DBFindEnum.ID, row.Cells("TransactionID").Value)
+                                    trns.DBFind(True, TransactionList.DBFindEnum.TransactionByID, row.Cells("TransactionID").Value)
                                     trns(0).DecertifyTRIPDebt(trns(0), Inmate)
                                 Next
                             Else
@@ -2000,7 +2000,7 @@ Partial Public Class ucInmate
                                 Globals.GlobalSettings.Database.JoinTransaction()
                                 For Each row As UltraGridRow In gridDebt.Selected.Rows
                                     Dim trns As New TransactionList
-                                    trns.DBFind(True, TransactionList.DBFindEnum.ID, row.Cells("TransactionID").Value)
+                                    trns.DBFind(True, TransactionList.DBFindEnum.TransactionByID, row.Cells("TransactionID").Value)
                                     ' Marking moves the debt into the debt collection fund. A debt
                                     ' already in that fund is reported and skipped.
                                     If trns(0).SecEntityID <> Globals.GlobalSettings.UserOptions.DebtCollectionFundID Then
@@ -2029,7 +2029,7 @@ Partial Public Class ucInmate
                                 Globals.GlobalSettings.Database.JoinTransaction()
                                 For Each row As UltraGridRow In gridDebt.Selected.Rows
                                     Dim trns As New TransactionList
-                                    trns.DBFind(True, TransactionList.DBFindEnum.ID, row.Cells("TransactionID").Value)
+                                    trns.DBFind(True, TransactionList.DBFindEnum.TransactionByID, row.Cells("TransactionID").Value)
                                     If trns(0).SecEntityID = Globals.GlobalSettings.UserOptions.DebtCollectionFundID Then
                                         trns.LoadDetailList()
                                         ' The prompt appears only when the debt number is blank,
@@ -2043,7 +2043,7 @@ Partial Public Class ucInmate
                                             ' then to this debt.
                                             If IsNumeric(sDebtNum) AndAlso sDebtNum > 0 Then
                                                 Dim trnDebtTransfer As New TransactionList
-                                                trnDebtTransfer.DBFind(True, TransactionList.DBFindEnum.ID, trns(0).ParentTransactionID)
+                                                trnDebtTransfer.DBFind(True, TransactionList.DBFindEnum.TransactionByID, trns(0).ParentTransactionID)
                                                 trnDebtTransfer.LoadDetailList()
                                                 If trnDebtTransfer.Count > 0 Then
                                                     For Each trn As Transaction In trnDebtTransfer

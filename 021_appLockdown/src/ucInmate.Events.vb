@@ -244,7 +244,7 @@ Partial Public Class ucInmate
 
     ''' <summary>Opens the booking ID for editing, for users allowed to edit it.</summary>
     Private Sub picBookingIDEdit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picBookingIDEdit.Click
-        If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.eEditBookingID) Then
+        If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.EditBookingIDs) Then
             txtBookingID.Visible = True
             txtBookingID.Enabled = True
             txtBookingID.BringToFront()

@@ -111,7 +111,7 @@ Partial Public Class ucInmate
     Private Sub LoadPropertyLocations()
         Dim LocationList As New libLockdown.LocationList
         LocationList.DBFind(True, libLockdown.LocationList.DBFindEnum.DBFindByHierarchy, 0)
-        LocationList.ActivateFilter("Type = " & libLockdown.Location.LocationTypes.letProperty)
+        LocationList.ActivateFilter("Type = " & libLockdown.Location.LocationType.letProperty)
         cmbLoc1.Items.Clear()
         cmbLoc2.Items.Clear()
         For Each Loc As libLockdown.Location In LocationList

@@ -134,13 +134,13 @@ Public Class ucInmateVisitLog
             ' facility.
             If _ShowAllUsers Then
                 If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CanDoSystemSetup) Then
-                    _UserList.DBFind(UserList.DBFindEnum.dbfAllUserList, 0)
+                    _UserList.DBFind(UserList.DBFindEnum.AllUsers, 0)
                 Else
                     _UserList.DBFind(UserList.DBFindEnum.dbfAllUserListForFacility, GlobalSettings.CurrentUser.DefaultFacilityID)
                 End If
             Else
                 If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CanDoSystemSetup) Then
-                    _UserList.DBFind(UserList.DBFindEnum.dbfActiveUserList, 0)
+                    _UserList.DBFind(UserList.DBFindEnum.AllActiveUsers, 0)
                 Else
                     _UserList.DBFind(UserList.DBFindEnum.dbfUserListForFacility, GlobalSettings.CurrentUser.DefaultFacilityID)
                 End If

@@ -340,7 +340,7 @@ Public Class ucKioskPickInmate
             Else
 
                 Dim lst As New FinancialEntityList
-                lst.DBFind(True, FinancialEntityList.DBFindEnum.ID_, txtID.Text.Trim)
+                lst.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, txtID.Text.Trim)
 
 
                 If lst.Count > 0 Then

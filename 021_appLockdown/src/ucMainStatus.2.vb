@@ -255,7 +255,7 @@ Partial Public Class ucMainStatus
             ' With HideTimerExceptions set, the error is logged and the tick ends quietly.
             ' Otherwise Throw rethrows it with its original stack.
             If Globals.GlobalSettings.UserOptions.HideTimerExceptions("") Then
-                EventLogEntry(Me.GetType, "Generic Sql Exception: ", EventLogType.Database_Error, Ex)
+                EventLogEntry(Me.GetType, "Generic Sql Exception: ", EventLogType.Error, Ex)
                 Exit Sub
             Else
                 Throw

@@ -46,11 +46,11 @@ Public Class ucMenuPrint
             Dim EntityCustomer As FinancialEntity
             Dim EntityLocation As FinancialEntity
 
-            lstTobacco.dbfind(True, FinancialEntityList.DBFindEnum.dbfindByEntityID, GlobalSettings.UserOptions.DefaultSaleEntityID(String.Empty))
+            lstTobacco.dbfind(True, FinancialEntityList.DBFindEnum.EntityID, GlobalSettings.UserOptions.DefaultSaleEntityID(String.Empty))
             If lstTobacco.Count > 0 Then
                 EntityTobacco = lstTobacco.Item(0)
                 ' The same list is reused to look up the customer that owns the sale entity.
-                lstTobacco.dbfind(True, FinancialEntityList.DBFindEnum.dbfindByEntityID, EntityTobacco.CustomerID)
+                lstTobacco.dbfind(True, FinancialEntityList.DBFindEnum.EntityID, EntityTobacco.CustomerID)
                 If lstTobacco.Count > 0 Then
                     EntityCustomer = lstTobacco.Item(0)
                     If EntityCustomer IsNot Nothing Then nPricelistID = EntityCustomer.GetPricelist()
@@ -252,7 +252,7 @@ Public Class ucMenuPrint
         cmbRestrictions.SelectedIndex = 0
 
         Dim lstRestrictions As New RestrictionList
-        lstRestrictions.dbfind(RestrictionList.DBFindEnum.dbfindAll, 0)
+        lstRestrictions.dbfind(RestrictionList.DBFindEnum.All, 0)
         ' Restrictions are listed by name after the "None" entry.
         lstRestrictions.ActivateFilter("", "Name ASC", DataViewRowState.CurrentRows)
         For Each Restriction As Restriction In lstRestrictions

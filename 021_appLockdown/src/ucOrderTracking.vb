@@ -84,7 +84,7 @@ Public Class ucOrderTracking
         txtBarCode.Text = Barcode
         ' A blank badge skips the lookup and falls through to the not-found message.
         If txtBarCode.Text.Trim.Length > 0 Then
-            _Users.DBFind(UserList.DBFindEnum.Barcode, Barcode)
+            _Users.DBFind(UserList.DBFindEnum.ByBarcode, Barcode)
         End If
         If _Users.Count > 0 Then
             ' _User must be set before the focus moves, or txtCustomerEntityID_Enter sees no user

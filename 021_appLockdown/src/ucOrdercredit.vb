@@ -202,7 +202,7 @@ Public Class ucOrderCredit
         ' The sale entity's inventory decides which product records, and so which onsite flags,
         ' apply.
         Dim SaleEntity As FinancialEntity = GlobalSettings.SiteFunds.Find(Me._Invoice.SaleEntityID)
-        ipList.DBFind(True, libLockdown.InventoryProductList.DBFindEnum.InventoryID, SaleEntity.InventoryID)
+        ipList.DBFind(True, libLockdown.InventoryProductList.DBFindEnum.ByInventoryID, SaleEntity.InventoryID)
 
         For Each r In Me.gridTransactions.Rows
 
@@ -211,7 +211,7 @@ Public Class ucOrderCredit
                 Continue For
             End If
 
-            ip = ipList.Find(libLockdown.InventoryProductList.FindEnum.ProductID, r.Cells("ProductID").Value)
+            ip = ipList.Find(libLockdown.InventoryProductList.FindEnum.ByProductID, r.Cells("ProductID").Value)
             If ip IsNot Nothing Then
 
                 If ip.IsOnsiteItem AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CREDIT_ONSITE_ORDER) Then
@@ -452,7 +452,7 @@ Public Class ucOrderCredit
 
             ''Order needed to be reversed in this line. True was ok in the past
             ' but I believe the comment is now being triggered which shouldn't happen, causing crash
-            prodlist.DBFind(True, InventoryProductList.DBFindEnum.ProductID, e.Cell.Row.Cells("ProductID").Value)
+            prodlist.DBFind(True, InventoryProductList.DBFindEnum.ByProductID, e.Cell.Row.Cells("ProductID").Value)
 
             If prodlist IsNot Nothing Then
                 prod = prodlist(0)

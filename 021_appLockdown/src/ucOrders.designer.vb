@@ -207,7 +207,7 @@ Partial Class ucOrders
         FinancialEntity1.DOCNumber = ""
         FinancialEntity1.DriversLicense = ""
         FinancialEntity1.EMType = ""
-        FinancialEntity1.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.egNone
+        FinancialEntity1.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Unspecified
         FinancialEntity1.EthnicCode = libLockdown.FinancialEntity.EthnicGroupEnum.egUnknown
         FinancialEntity1.EthnicCodeInt = 0
         FinancialEntity1.FederalID = ""

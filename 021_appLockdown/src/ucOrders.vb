@@ -156,7 +156,7 @@ Public Class ucOrders
         lblLimitAmount.Visible = True
         lblLimitDescription.Visible = True
         Dim srs As New RestrictionList
-        srs.dbfind(RestrictionList.DBFindEnum.dbfById, GlobalSettings.UserOptions.WeeklyLimitRestrictionID)
+        srs.dbfind(RestrictionList.DBFindEnum.ByID, GlobalSettings.UserOptions.WeeklyLimitRestrictionID)
         _AmountRestriction = srs.Item(0)
 
 

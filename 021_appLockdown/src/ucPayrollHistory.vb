@@ -117,7 +117,7 @@ Public Class ucPayrollHistory
                 Transacts = New libLockdown.TransactionList
                 ' The transaction is read again from the database so the IsVoided check below
                 ' reflects its current state, not the grid's copy.
-                Transacts.DBFind(True, libLockdown.TransactionList.DBFindEnum.DBFind_TransactionID, gridTransactions.Selected.Rows(0).Cells("TransactionID").Value)
+                Transacts.DBFind(True, libLockdown.TransactionList.DBFindEnum.TransactionByID, gridTransactions.Selected.Rows(0).Cells("TransactionID").Value)
                 Trans = Transacts.Item(0)
 
                 If Trans.IsVoided = True Then

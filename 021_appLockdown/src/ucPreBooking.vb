@@ -52,7 +52,7 @@ Public Class ucPreBooking
         ' Start must run before any money command, because _PreBookingFund is used for deposits
         ' and disbursements. If the configured fund is not found, this throws and the list is
         ' never loaded.
-        Funds.DBFind(UseCache:=True, SearchType:=FinancialEntityList.DBFindEnum.FindByEntityID, SearchCriteria:=Globals.GlobalSettings.UserOptions.PreBookingFundID)
+        Funds.DBFind(UseCache:=True, SearchType:=FinancialEntityList.DBFindEnum.EntityID, SearchCriteria:=Globals.GlobalSettings.UserOptions.PreBookingFundID)
         If Funds.Count > 0 Then
             _PreBookingFund = Funds.Item(0)
         Else
@@ -138,7 +138,7 @@ Public Class ucPreBooking
                 Dim PreBookingEdit As New frmPreBookingEdit
                 ' The designer hides the PreBookingID column, but it is still the key used to find
                 ' the entry. Without AllowEditPreBookings, a double-click does nothing.
-                PreBookingEdit.PreBooking = _PreBookings.Find(PreBookingList.FindEnum.FindByPreBookingID, CLng(gridPreBookings.Selected.Rows(0).Cells("PreBookingID").Text))
+                PreBookingEdit.PreBooking = _PreBookings.Find(PreBookingList.FindEnum.ByPreBookingID, CLng(gridPreBookings.Selected.Rows(0).Cells("PreBookingID").Text))
                 PreBookingEdit.ShowDialog()
                 LoadPreBookings()
             End If
@@ -171,7 +171,7 @@ Public Class ucPreBooking
     End Sub
     Private Sub cmdAddFunds_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddFunds.Click
         If gridPreBookings.Selected.Rows.Count > 0 Then
-            Dim PreBooking As PreBooking = _PreBookings.Find(PreBookingList.FindEnum.FindByPreBookingID, CLng(gridPreBookings.Selected.Rows(0).Cells("PreBookingID").Text))
+            Dim PreBooking As PreBooking = _PreBookings.Find(PreBookingList.FindEnum.ByPreBookingID, CLng(gridPreBookings.Selected.Rows(0).Cells("PreBookingID").Text))
             StartMoneyReceipt(PreBooking)
         Else
             MsgBox("Please select the Pre-Booking you want to add funds to.")
@@ -186,13 +186,13 @@ Public Class ucPreBooking
                 Dim Resident As New FinancialEntityList
                 ' ResidentEntityID must be set by the host. If no resident matches, the merge
                 ' silently does nothing.
-                Resident.DBFind(UseCache:=True, SearchType:=FinancialEntityList.DBFindEnum.FindByEntityID, SearchCriteria:=ResidentEntityID)
+                Resident.DBFind(UseCache:=True, SearchType:=FinancialEntityList.DBFindEnum.EntityID, SearchCriteria:=ResidentEntityID)
                 If Resident.Count > 0 Then
                     Dim Response As DialogResult = MessageBox.Show(String.Format("Are you sure you want to merge this Pre-Booking with {0}?", Resident.Item(0).DisplayName), "Confirm Merge", MessageBoxButtons.YesNo)
 
                     If Response = DialogResult.Yes Then
                         ' The control closes after the merge instead of reloading the list.
-                        _PreBookings.Find(PreBookingList.FindEnum.FindByPreBookingID, CLng(gridPreBookings.Selected.Rows(0).Cells("PreBookingID").Text)).Merge(Resident.Item(0))
+                        _PreBookings.Find(PreBookingList.FindEnum.ByPreBookingID, CLng(gridPreBookings.Selected.Rows(0).Cells("PreBookingID").Text)).Merge(Resident.Item(0))
                         RaiseEvent CloseMe()
                     End If
                 End If
@@ -246,7 +246,7 @@ Public Class ucPreBooking
                         Comment = CommentEntry.UserInput
                     End If
                 Loop
-                Dim PreBooking As PreBooking = _PreBookings.Find(PreBookingList.FindEnum.FindByPreBookingID, CLng(gridPreBookings.Selected.Rows(0).Cells("PreBookingID").Text))
+                Dim PreBooking As PreBooking = _PreBookings.Find(PreBookingList.FindEnum.ByPreBookingID, CLng(gridPreBookings.Selected.Rows(0).Cells("PreBookingID").Text))
                 PreBooking.Void(Comment)
                 LoadPreBookings()
             End If
@@ -256,7 +256,7 @@ Public Class ucPreBooking
     End Sub
     Private Sub cmdDisburse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDisburse.Click
         If gridPreBookings.Selected.Rows.Count > 0 Then
-            Dim PreBooking As PreBooking = _PreBookings.Find(PreBookingList.FindEnum.FindByPreBookingID, CLng(gridPreBookings.Selected.Rows(0).Cells("PreBookingID").Text))
+            Dim PreBooking As PreBooking = _PreBookings.Find(PreBookingList.FindEnum.ByPreBookingID, CLng(gridPreBookings.Selected.Rows(0).Cells("PreBookingID").Text))
 
             ' The debit option is offered only when debit cards are enabled and the user may
             ' disburse. Otherwise the cash/check screen opens directly.

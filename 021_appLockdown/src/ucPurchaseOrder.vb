@@ -48,8 +48,8 @@ Public Class ucPurchaseOrder
     ''' filters on _Inventory.
     ''' </summary>
     Public Sub Start()
-        _Users.DBFind(libLockdown.UserList.DBFindEnum.eAll, 0)
-        _Vendors.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.eByGroupSorted, libLockdown.FinancialEntity.EntityGroupEnum.eVendor)
+        _Users.DBFind(libLockdown.UserList.DBFindEnum.AllUsers, 0)
+        _Vendors.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.eByGroupSorted, libLockdown.FinancialEntity.EntityGroupEnum.Vendor)
         LoadInventoryLocationCombo(cmbInventoryLocations, lblInventoryLocation)
         cmbInventoryLocations.SelectedIndex = 0
         LoadPurchaseOrders()
@@ -77,7 +77,7 @@ Public Class ucPurchaseOrder
         Try
             PurchaseOrders = New libLockdown.TransactionList
             If _ShowAll Then
-                PurchaseOrders.DBFind(True, libLockdown.TransactionList.DBFindEnum.eTransactionByType, 0)
+                PurchaseOrders.DBFind(True, libLockdown.TransactionList.DBFindEnum.ByTransactionType, 0)
                 lblShowAll.Text = "Show Active"
             Else
                 PurchaseOrders.DBFind(True, libLockdown.TransactionList.DBFindEnum.eOpenPurchaseOrderOrReceiptItems, 0)
@@ -305,7 +305,7 @@ Public Class ucPurchaseOrder
             Dim tl As New libLockdown.TransactionList
             ' Reads the transaction again from the database by ID instead of using the cached
             ' list.
-            tl.DBFind(True, libLockdown.TransactionList.DBFindEnum.eTransactionByID, CLng(gridPOS.Selected.Rows(0).Cells("TransactionID").Text))
+            tl.DBFind(True, libLockdown.TransactionList.DBFindEnum.TransactionByID, CLng(gridPOS.Selected.Rows(0).Cells("TransactionID").Text))
             If tl.Count > 0 Then
                 Dim t As libLockdown.Transaction = tl.Item(0)
                 If t.IsVoided Then
@@ -427,7 +427,7 @@ Public Class ucPurchaseOrder
 
             t = PurchaseOrders.Find(CLng(gridPOS.Selected.Rows(0).Cells("TransactionID").Value))
             ' The order's vendor must exist, because Item(0) is read without a count check.
-            FEL.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.eFinancialEntityByID, t.PrimaryEntityID)
+            FEL.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityID, t.PrimaryEntityID)
             Dim FE As libLockdown.FinancialEntity = FEL.Item(0)
 
             If Globals.GlobalSettings.UserOptions.EnablePOExport("") Then

@@ -90,7 +90,7 @@ Public Class ucPurchaseOrderEdit
 
     Private Sub LoadPODetails()
         If _PurchaseOrderID > 0 Then
-            _PODetails.DBFind(True, InventoryDetailList.DBFindEnum.TransactionID, _PurchaseOrder.TransactionID)
+            _PODetails.DBFind(True, InventoryDetailList.DBFindEnum.ByTransactionID, _PurchaseOrder.TransactionID)
         Else
             'clear all purchase order details in case of user changing vendors midway through screen.
             _PODetails.Clear()
@@ -102,7 +102,7 @@ Public Class ucPurchaseOrderEdit
         cmbVendors.Items.Clear()
         cmbVendors.Enabled = True
 
-        _Vendors.DBFind(True, FinancialEntityList.DBFindEnum.GroupID, FinancialEntity.EntityGroupEnum.Vendor)
+        _Vendors.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Vendor)
         _Vendors.ActivateFilter("IsActive=1", "Name ASC", DataViewRowState.CurrentRows)
 
         Dim vendor As FinancialEntity
@@ -169,13 +169,13 @@ Public Class ucPurchaseOrderEdit
 
         ' Each early exit below leaves Code, stock, reorder and priority unset for the row.
         Dim VendorProductID As Integer = e.Row.Cells("VendorProductID").Value
-        Dim VendorProd As VendorProduct = VendorProducts.Find(VendorProductList.FindEnum.VendorProductID, VendorProductID, False)
+        Dim VendorProd As VendorProduct = VendorProducts.Find(VendorProductList.FindEnum.ByVendorProductID, VendorProductID, False)
         If VendorProd Is Nothing Then Exit Sub
 
-        Dim prod As Product = _Products.Find(ProductList.FindEnum.ProductID, VendorProd.ProductID)
+        Dim prod As Product = _Products.Find(ProductList.FindEnum.ByProductID, VendorProd.ProductID)
         If prod Is Nothing Then Exit Sub
 
-        Dim inv As InventoryProduct = _InvProducts.Find(InventoryProductList.FindEnum.ProductID, prod.ProductID)
+        Dim inv As InventoryProduct = _InvProducts.Find(InventoryProductList.FindEnum.ByProductID, prod.ProductID)
         If inv Is Nothing Then Exit Sub
 
 
@@ -206,7 +206,7 @@ Public Class ucPurchaseOrderEdit
         End If
 
         'display qty purchased if there are any current PO's.
-        _PODetails.Find(InventoryDetailList.FindEnum.VendorProductID, VendorProd.VendorProductID)
+        _PODetails.Find(InventoryDetailList.FindEnum.ByVendorProductID, VendorProd.VendorProductID)
         ' The Count and the item at index 0 are read from _PODetails after the Find call. They
         ' rely on that call having narrowed the list to this vendor product.
         If _PODetails.Count > 0 Then
@@ -348,7 +348,7 @@ Public Class ucPurchaseOrderEdit
             End If
 
         ElseIf e.Cell.Column.Key = "QtyPurchase" Then
-            Dim vp As VendorProduct = VendorProducts.Find(VendorProductList.FindEnum.VendorProductID, e.Cell.Row.Cells("VendorProductID").Value, False)
+            Dim vp As VendorProduct = VendorProducts.Find(VendorProductList.FindEnum.ByVendorProductID, e.Cell.Row.Cells("VendorProductID").Value, False)
             If Not vp Is Nothing Then
                 ' Pieces are units times pieces per unit. For example, 3 units at 6 per unit gives
                 ' 18 pieces.
@@ -378,7 +378,7 @@ Public Class ucPurchaseOrderEdit
         Dim TransactionID As Int64
         Dim vdl As New VendorDetailList
         Dim vd As VendorDetail
-        vdl.DBFind(VendorDetailList.DBFindEnum.EntityID, _VendorEntityID)
+        vdl.DBFind(VendorDetailList.DBFindEnum.ByEntityID, _VendorEntityID)
         If vdl.Count > 0 Then vd = vdl(0)
         PODetails = New InventoryDetailList
 
@@ -397,7 +397,7 @@ Public Class ucPurchaseOrderEdit
             End If
 
             'get the vendor detail information.
-            vdl.DBFind(VendorDetailList.DBFindEnum.EntityID, _Vendor.EntityID)
+            vdl.DBFind(VendorDetailList.DBFindEnum.ByEntityID, _Vendor.EntityID)
             If vdl.Count > 0 Then vd = vdl(0)
 
             'warn if the minimum shipping balance is not met.
@@ -424,8 +424,8 @@ Public Class ucPurchaseOrderEdit
                             If CDbl(row.Cells("QtyPurchase").Value) > 0 Then
 
                                 'get from vendorProduct, not Product
-                                vp = VendorProducts.Find(VendorProductList.FindEnum.VendorProductID, row.Cells("VendorProductID").Value, False)
-                                p = _Products.Find(ProductList.FindEnum.ProductID, vp.ProductID)
+                                vp = VendorProducts.Find(VendorProductList.FindEnum.ByVendorProductID, row.Cells("VendorProductID").Value, False)
+                                p = _Products.Find(ProductList.FindEnum.ByProductID, vp.ProductID)
                                 PODetail = PODetails.NewInventoryDetail
                                 PODetail.VendorProductID = vp.VendorProductID
                                 PODetail.ProductID = p.ProductID
@@ -458,7 +458,7 @@ Public Class ucPurchaseOrderEdit
                         ' report can use its Reference.
                         TransactionID = _Vendor.PurchaseOrder(GlobalSettings.Database, Inventory, Nothing, CInt(nmPONumber.Value), CInt(nmInvoiceID.Value), PODetails, txtComment.Text, Now, Now, "", 0, 0)
                         Dim tl As New TransactionList
-                        tl.DBFind(True, TransactionList.DBFindEnum.TransactionID, TransactionID)
+                        tl.DBFind(True, TransactionList.DBFindEnum.TransactionByID, TransactionID)
                         Dim trans As Transaction = tl(0)
 
                         'export to vendor?

@@ -85,7 +85,7 @@ Public Class ucPurchaseOrderRcv
         Set(ByVal Value As Integer)
             _PurchaseOrderID = Value
             _PurchaseOrders = New libLockdown.TransactionList
-            _PurchaseOrders.DBFind(True, libLockdown.TransactionList.DBFindEnum.ID, _PurchaseOrderID)
+            _PurchaseOrders.DBFind(True, libLockdown.TransactionList.DBFindEnum.TransactionByID, _PurchaseOrderID)
             If _PurchaseOrders.Count > 0 Then
                 _PurchaseOrder = _PurchaseOrders(0)
                 _VendorEntityID = _PurchaseOrder.PrimaryEntityID
@@ -93,7 +93,7 @@ Public Class ucPurchaseOrderRcv
                 txtComment.Text = _PurchaseOrder.CommentOrig
                 nmPONumber.Value = _PurchaseOrder.Reference
                 nmInvoiceID.Value = _PurchaseOrder.InvoiceID
-                _Vendors.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.ByEntityID, _PurchaseOrder.PrimaryEntityID)
+                _Vendors.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityID, _PurchaseOrder.PrimaryEntityID)
                 _Vendor = _Vendors.Item(0)
                 lblVendorName.Text = "PO #" & _PurchaseOrder.Reference & " - " & _Vendor.DisplayName
             Else

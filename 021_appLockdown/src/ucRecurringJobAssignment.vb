@@ -20,8 +20,8 @@ Public Class ucRecurringJobAssignment
         ' Loads the facility's recurring assignments, then all pay grades and all jobs.
         ' DisplayGrid needs all three loaded before it runs.
         _JobAssignmentDisplay.DBFind(True, JobAssignmentsList.DBFindEnum.dbfind_RecurringByFacilityID, 0, Globals.GlobalSettings.CurrentFacility.FacilityID)
-        _PayGrades.DBFind(True, JobPayGradesList.DBFindEnum.dbfind_All, 0)
-        _Jobs.DBFind(True, ResidentWorkerJobList.DBFindEnum.dbfind_All, 0, 0)
+        _PayGrades.DBFind(True, JobPayGradesList.DBFindEnum.All, 0)
+        _Jobs.DBFind(True, ResidentWorkerJobList.DBFindEnum.All, 0, 0)
 
         DisplayGrid()
         DisplayJobs()
@@ -46,7 +46,7 @@ Public Class ucRecurringJobAssignment
         For Each r As Infragistics.Win.UltraWinGrid.UltraGridRow In gridAssignments.Rows
             ' Resident, PayGrade, TotalPay and JobName are display columns, so they are filled in
             ' again on every rebind. Each row runs its own resident lookup.
-            _Residents.DBFind(True, FinancialEntityList.DBFindEnum.dbfind_ID, r.Cells("EntityID").Value)
+            _Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, r.Cells("EntityID").Value)
             If _Residents.Count > 0 Then
                 _Resident = _Residents(0)
                 r.Cells("Resident").Value = _Resident.Name

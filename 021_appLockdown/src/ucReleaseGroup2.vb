@@ -233,7 +233,7 @@ Public Class ucReleaseGroup2
         Dim t As Boolean = False
 
         For Each Resident In Residents
-            AvailableResidents.DBFind(False, FinancialEntityList.DBFindEnum.DBFindFinancialEntityID, Resident.EntityID)
+            AvailableResidents.DBFind(False, FinancialEntityList.DBFindEnum.EntityID, Resident.EntityID)
 
             If Not GlobalSettings.CashDrawer.CashDrawerID = GlobalSettings.UserOptions.SavingsCashDrawerID("") Then
 
@@ -285,7 +285,7 @@ Public Class ucReleaseGroup2
 
                     ' The group fund comes from ReleaseGroupFundEntityID. If none is found, the
                     ' thrown error is shown by the outer catch as Release Failed.
-                    GroupFunds.DBFind(True, FinancialEntityList.DBFindEnum.DBFindFinancialEntityID, GlobalSettings.UserOptions.ReleaseGroupFundEntityID(""))
+                    GroupFunds.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, GlobalSettings.UserOptions.ReleaseGroupFundEntityID(""))
 
                     If GroupFunds.Count < 1 Then
                         Throw New Exception("Could not locate collection fund.")

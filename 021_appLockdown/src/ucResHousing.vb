@@ -44,7 +44,7 @@ Public Class ucResHousing
             If Globals.GlobalSettings.UserOptions.HousingGridWithPreordersOnly() = True Then
                 Throw New NotImplementedException("Housing grid preorder option is not supported with a primary resident restriction specified.")
             Else
-                Me.Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.FindByRestriction201InmateType, FinancialEntity.EntityGroupEnum.ResidentEntity, Nothing, Nothing, Restriction, clDatabase.SearchParameterGroup.LogicalOperationEnum.OperandAnd)
+                Me.Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.FindByRestriction201InmateType, FinancialEntity.EntityGroupEnum.Resident, Nothing, Nothing, Restriction, clDatabase.SearchParameterGroup.LogicalOperationEnum.OperandAnd)
             End If
 
 
@@ -52,9 +52,9 @@ Public Class ucResHousing
 
             'otherwise just do a normal inmate search
             If Globals.GlobalSettings.UserOptions.HousingGridWithPreordersOnly() = True Then
-                Me.Residents.DBFind(True, FinancialEntityList.DBFindEnum.MostRecentInmatePreorderTicketedInActiveAlertsPreorderTicket, FinancialEntity.EntityGroupEnum.ResidentEntity)
+                Me.Residents.DBFind(True, FinancialEntityList.DBFindEnum.MostRecentInmatePreorderTicketedInActiveAlertsPreorderTicket, FinancialEntity.EntityGroupEnum.Resident)
             Else
-                Me.Residents.DBFind(True, FinancialEntityList.DBFindEnum.FindByRestriction201InmateType, FinancialEntity.EntityGroupEnum.ResidentEntity)
+                Me.Residents.DBFind(True, FinancialEntityList.DBFindEnum.FindByRestriction201InmateType, FinancialEntity.EntityGroupEnum.Resident)
             End If
         End If
 
@@ -93,7 +93,7 @@ Public Class ucResHousing
                     ' This filter is applied to the shared global Locations list. The Finally
                     ' block removes it so other screens see the whole list, even if building the
                     ' drop-down fails.
-                    Globals.GlobalSettings.Locations.ActivateFilter("Type = " & libLockdown.Location.LocationTypeEnum.Location1, "Name ASC")
+                    Globals.GlobalSettings.Locations.ActivateFilter("Type = " & libLockdown.Location.LocationType.Location1, "Name ASC")
                     For Each Loc In Globals.GlobalSettings.Locations
                         item = New Infragistics.Win.ValueListItem()
                         item.DisplayText = Loc.Name
@@ -124,7 +124,7 @@ Public Class ucResHousing
                     Dim vlst As New Infragistics.Win.ValueList()
                     Dim item As Infragistics.Win.ValueListItem
                     Dim Loc As libLockdown.Location
-                    Globals.GlobalSettings.Locations.ActivateFilter("Type = " & libLockdown.Location.LocationTypeEnum.Location2, "Name ASC")
+                    Globals.GlobalSettings.Locations.ActivateFilter("Type = " & libLockdown.Location.LocationType.Location2, "Name ASC")
                     For Each Loc In Globals.GlobalSettings.Locations
                         item = New Infragistics.Win.ValueListItem()
                         item.DisplayText = Loc.Name
@@ -150,7 +150,7 @@ Public Class ucResHousing
                     Dim vlst As New Infragistics.Win.ValueList()
                     Dim item As Infragistics.Win.ValueListItem
                     Dim Loc As libLockdown.Location
-                    Globals.GlobalSettings.Locations.ActivateFilter("Type = " & libLockdown.Location.LocationTypeEnum.Location3, "Name ASC")
+                    Globals.GlobalSettings.Locations.ActivateFilter("Type = " & libLockdown.Location.LocationType.Location3, "Name ASC")
                     For Each Loc In Globals.GlobalSettings.Locations
                         item = New Infragistics.Win.ValueListItem()
                         item.DisplayText = Loc.Name
@@ -182,7 +182,7 @@ Public Class ucResHousing
                     Dim vlst As New Infragistics.Win.ValueList()
                     Dim item As Infragistics.Win.ValueListItem
                     Dim Loc As libLockdown.Location
-                    Globals.GlobalSettings.Locations.ActivateFilter("Type = " & libLockdown.Location.LocationTypeEnum.Location4, "Name ASC")
+                    Globals.GlobalSettings.Locations.ActivateFilter("Type = " & libLockdown.Location.LocationType.Location4, "Name ASC")
                     For Each Loc In Globals.GlobalSettings.Locations
                         item = New Infragistics.Win.ValueListItem()
                         item.DisplayText = Loc.Name
@@ -219,7 +219,7 @@ Public Class ucResHousing
         Dim TempList As New FinancialEntityList()
 
         'read whole table into housing
-        Housing.DBFind(True, FinancialEntityList.DBFindEnum.FindByRestriction201InmateType, FinancialEntity.EntityGroupEnum.ResidentEntity)
+        Housing.DBFind(True, FinancialEntityList.DBFindEnum.FindByRestriction201InmateType, FinancialEntity.EntityGroupEnum.Resident)
 
         For Each TempHousing In Residents
             'loop through existing edited housing list
@@ -230,7 +230,7 @@ Public Class ucResHousing
 
                 ' A resident missing from the reloaded search is fetched on its own by EntityID.
                 If Existing Is Nothing Then
-                    TempList.DBFind(True, FinancialEntityList.DBFindEnum.FindByEntityID, TempHousing.EntityID)
+                    TempList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, TempHousing.EntityID)
                     Existing = TempList(0)
                 End If
                 Existing.Location1 = TempHousing.Location1

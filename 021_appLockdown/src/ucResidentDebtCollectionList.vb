@@ -365,7 +365,7 @@ Public Class ucResidentDebtCollectionList
                     Dim ReleasedBefore As New ArrayList
                     Dim tempEntity As FinancialEntity
 
-                    productFundList.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDs, Globals.GlobalSettings.UserOptions.DebtCollectionFundID)
+                    productFundList.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, Globals.GlobalSettings.UserOptions.DebtCollectionFundID)
                     ' Item(0) throws if DebtCollectionFundID finds no entity. The Catch below
                     ' shows the error.
                     tempEntity = productFundList.Item(0)

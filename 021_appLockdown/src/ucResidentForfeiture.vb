@@ -103,7 +103,7 @@ Public Class ucResidentForfeiture
         Try
             _BankAccount = CType(Me.cmbBankAccount.Value, BankAccount)
         Catch ex As Exception
-            LogToLog4Net(ex.Message, EventLogType.Exclamation, Log4NetLog)
+            LogToLog4Net(ex.Message, EventLogType.Warning, Log4NetLog)
             GlobalSettings.Database.RollbackTransaction()
         End Try
     End Sub
@@ -325,7 +325,7 @@ Public Class ucResidentForfeiture
                                     ' Each payment transaction gets one detail row tagged with
                                     ' this forfeiture. An existing detail is retagged rather than
                                     ' duplicated.
-                                    nTransDetails.DBFind(True, TransactionDetailList.DBFindEnum.LoadByTransactionID, BillID)
+                                    nTransDetails.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, BillID)
                                     If nTransDetails.Count < 1 Then
                                         TransDetail.TransactionID = BillID
                                         TransDetail.ForfeitureID = NewForfeiture.ForfeitureID
@@ -358,7 +358,7 @@ Public Class ucResidentForfeiture
                                 Dim nTransaction As Transaction = nTransactions(0)
                                 Dim TransDetail As New TransactionDetail
                                 Dim nTransDetails As New TransactionDetailList
-                                nTransDetails.DBFind(True, TransactionDetailList.DBFindEnum.LoadByTransactionID, nTransaction.TransactionID)
+                                nTransDetails.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, nTransaction.TransactionID)
                                 If nTransDetails.Count < 1 Then
                                     TransDetail.TransactionID = nTransaction.TransactionID
                                     TransDetail.ForfeitureID = NewForfeiture.ForfeitureID
@@ -395,7 +395,7 @@ Public Class ucResidentForfeiture
                         Dim CollectionsList As New TransactionList
                         ' This reloads _BankAccounts with just the selected account, which
                         ' BankAccountSubtitle then names on the report.
-                        _BankAccounts.DBFind(BankAccountList.DBFindEnum.LoadByBankAccountID, _BankAccount.BankAccountID)
+                        _BankAccounts.DBFind(BankAccountList.DBFindEnum.ByID, _BankAccount.BankAccountID)
                         CollectionsList.DBFind(True, TransactionList.DBFindEnum.BankAccountForfeitures, ForfeitureSiteFund.EntityID, 0, ForfeitureDate, FinishDate, -1, -1, _BankAccounts)
                         CollectionsList.ActivateFilter("", "DatePosted DESC")
                         Dim CollectionsReport As New rptAccountForfeitures

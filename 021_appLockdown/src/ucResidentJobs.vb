@@ -70,7 +70,7 @@ Public Class ucResidentJobs
         lblHideInactive.Visible = Not lblHideInactive.Visible
         If lblHideInactive.Visible = True Then
             _ResidentJobs = New ResidentWorkerJobList
-            _ResidentJobs.DBFind(True, ResidentWorkerJobList.DBFindEnum.FindAll, 0, 0)
+            _ResidentJobs.DBFind(True, ResidentWorkerJobList.DBFindEnum.All, 0, 0)
             ' Passing False keeps the list just loaded with FindAll. If FindAll returns nothing,
             ' the empty list makes DisplayJobs load the facility's jobs instead.
             Me.DisplayJobs(False)

@@ -381,7 +381,7 @@ Partial Public Class ucResidentOrders
         Dim transactions As New TransactionList
         Dim entities As New FinancialEntityList
         entities.DBAddToList(Entity)
-        transactions.DBFind(True, TransactionList.DBFindEnum.TransactionID, InvoiceTrans)
+        transactions.DBFind(True, TransactionList.DBFindEnum.TransactionByID, InvoiceTrans)
         Invoices.DBFind(InvoiceList.DBFindEnum.InvoiceKey, transactions(0).InvoiceID)
         If Globals.GlobalSettings.UserOptions.INVResidentReceiptFormat = Lookup1001ID.InvoiceLayoutOptionEnum.ReceiptClickAndBuy Then
             ' Detail lines are limited to the day after the invoice was finalized, from

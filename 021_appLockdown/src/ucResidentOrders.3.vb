@@ -284,7 +284,7 @@ Partial Public Class ucResidentOrders
             Dim NowMinusOneMonth As Date = Now.AddMonths(-1)
             Dim TransList As New TransactionList
             If Globals.GlobalSettings.UserOptions.ImmediatelyPrintOnSiteCommissary("") Then
-                TransList.DBFind(TransactionList.DBFindEnum.dbfByTypeAndDateRange, Transaction.TransactionTypes.Deposit, 0, NowMinusOneMonth, NowPlusOneDay)
+                TransList.DBFind(TransactionList.DBFindEnum.dbfByTypeAndDateRange, Transaction.TransactionType.Deposit, 0, NowMinusOneMonth, NowPlusOneDay)
                 If TransList.Count > 0 Then
                     TransList.ActivateFilter("", "DatePosted DESC", DataViewRowState.CurrentRows)
                     NowMinusOneMonth = TransList(0).DatePosted.AddSeconds(10)
@@ -304,7 +304,7 @@ Partial Public Class ucResidentOrders
             If Globals.GlobalSettings.UserOptions.ImmediatelyPrintOnSiteCommissary("") Then
                 ' This reruns the same query with the start moved past the newest earlier deposit,
                 ' so each transaction here came from the InvoiceAllOrders call above.
-                TransList.DBFind(TransactionList.DBFindEnum.dbfByTypeAndDateRange, Transaction.TransactionTypes.Deposit, 0, NowMinusOneMonth, NowPlusOneDay)
+                TransList.DBFind(TransactionList.DBFindEnum.dbfByTypeAndDateRange, Transaction.TransactionType.Deposit, 0, NowMinusOneMonth, NowPlusOneDay)
                 If Globals.GlobalSettings.UserOptions.INVResidentReceiptFormat("") = InvoiceReportListing.ResidentReceipts Then
                     'were printing this by each transaction instead of entire list
                     Dim icm_Details As New InvoiceDetailList
@@ -312,7 +312,7 @@ Partial Public Class ucResidentOrders
                     For Each t As libLockdown.Transaction In TransList
                         ' Each deposit's invoice details are loaded fresh. RL is cleared so each
                         ' set of receipts belongs to one transaction only.
-                        icm_Details.DBFind(True, InvoiceDetailList.DBFindEnum.dbfByInvoiceID, t.InvoiceID)
+                        icm_Details.DBFind(True, InvoiceDetailList.DBFindEnum.ByInvoiceID, t.InvoiceID)
                         RL.Clear()
                         For Each item As libLockdown.InvoiceDetail In icm_Details
                             RL.DBFind(False, FinancialEntityList.DBFindEnum.dbfByCustomerID, item.OrderEntityID)
@@ -341,13 +341,13 @@ Partial Public Class ucResidentOrders
                         Dim invoices As New InvoiceList
                         Dim entities As New FinancialEntityList
                         Dim transDetails As New TransactionDetailList
-                        transDetails.DBFind(True, TransactionDetailList.DBFindEnum.dbfByTransactionID, trans.TransactionID)
+                        transDetails.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, trans.TransactionID)
                         If transDetails.Count > 0 Then
                             ' The invoice is found through the posting ID of the transaction's
                             ' first detail line. Entities and details are then read for that
                             ' invoice.
                             invoiceDetails.DBFind(True, InvoiceDetailList.DBFindEnum.dbfByCommissaryPostingID, transDetails.Item(0).PostingID)
-                            invoices.DBFind(InvoiceList.DBFindEnum.dbfByInvoiceID, invoiceDetails.Item(0).InvoiceID)
+                            invoices.DBFind(InvoiceList.DBFindEnum.ByInvoiceID, invoiceDetails.Item(0).InvoiceID)
                             entities.DBFind(True, FinancialEntityList.DBFindEnum.dbfInvoiceReceiptsByInvoiceIDOnly, invoiceDetails.Item(0).InvoiceID)
                             If invoices.Count > 0 Then
                                 RunPrintInvoiceReceipts(modPrinting.ViewPrintEnum.Print, modReports.SortOrder.ByID, invoices.Item(0), entities, invoiceDetails)

@@ -343,7 +343,7 @@ Partial Public Class ucResidentOrders
         tmpList.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.dbfResidentsActiveOnlyWithCalculations, "", 0, 0, False, restrictionlist, restrictionrules, clDatabase.SearchParameterGroup.LogicalOperationEnum.sgAnd)
         ' Preorders are limited to the residents found above, passed as their ID list.
         tmpPreorders.DBFind(True, libLockdown.PreorderList.DBFindEnum.dbfByEntityIDList, GlobalSettings.UserOptions.DefaultSaleEntityID, tmpList.BuildEntityIDListString)
-        tmpproducts.DBFind(True, ProductList.DBFindEnum.dbfAll, 0)
+        tmpproducts.DBFind(True, ProductList.DBFindEnum.All, 0)
 
         Dim myreport As New rptINVResDetailPreview
 

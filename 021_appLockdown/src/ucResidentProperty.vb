@@ -90,13 +90,13 @@ Public Class ucResidentProperty
                 ' Location and resident searches match residents first, then keep only property
                 ' rows whose EntityID is in that set.
                 Dim List As New FinancialEntityList
-                List.DBFind(True, FinancialEntityList.DBFindEnum.FindByEntityGroup, FinancialEntity.EntityGroupEnum.Inmate)
+                List.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident)
                 ' A match in any one of the four location fields is enough.
                 List.ActivateFilter("Location1 like '%" & txtFilter.Text.Trim.Replace("'", "''") & "%' OR Location2 like '%" & txtFilter.Text.Trim.Replace("'", "''") & "%' OR Location3 like '%" & txtFilter.Text.Trim.Replace("'", "''") & "%' OR Location4 like '%" & txtFilter.Text.Trim.Replace("'", "''") & "%'", "", DataViewRowState.CurrentRows)
                 _ResidentPropertyList.ActivateFilter("EntityID IN " & List.BuildEntityIDListString, "", DataViewRowState.CurrentRows)
             ElseIf cmbSearchBy.SelectedIndex = SearchByEnum.SearchByResident Then
                 Dim List As New FinancialEntityList
-                List.DBFind(True, FinancialEntityList.DBFindEnum.FindByEntityGroup, FinancialEntity.EntityGroupEnum.Inmate)
+                List.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident)
                 List.ActivateFilter("SSNString like '%" & txtFilter.Text.Trim.Replace("'", "''") & "%'", "", DataViewRowState.CurrentRows)
                 _ResidentPropertyList.ActivateFilter("EntityID IN " & List.BuildEntityIDListString, "", DataViewRowState.CurrentRows)
             Else
@@ -272,7 +272,7 @@ Public Class ucResidentProperty
         Else
             ' Groups are matched by their menu text. If no group has that name, the previous group
             ' ID stays in use.
-            View.DBFind(PropertyGroupList.DBFindEnum.FindByGroupName, Value)
+            View.DBFind(PropertyGroupList.DBFindEnum.ByGroupName, Value)
             If View.Count > 0 Then
                 _SelectedPropertyGroupID = View.Item(0).PropertyGroupID
             End If
@@ -336,7 +336,7 @@ Public Class ucResidentProperty
             ' to the edit screen.
             If ResidentPropertyList.Count > 0 AndAlso ResidentPropertyList(0).EntityID > 0 Then
                 List = New FinancialEntityList
-                List.DBFind(True, FinancialEntityList.DBFindEnum.FindByEntityID, ResidentPropertyList(0).EntityID)
+                List.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, ResidentPropertyList(0).EntityID)
                 Resident = List.Find(ResidentPropertyList(0).EntityID)
             Else
                 Resident = Nothing
@@ -373,7 +373,7 @@ Public Class ucResidentProperty
         If _PropertyDisplay = PropertyDisplayList.Assigned Then
             If _AllResidents Is Nothing Then
                 _AllResidents = New FinancialEntityList
-                _AllResidents.DBFind(True, FinancialEntityList.DBFindEnum.FindAll, 0)
+                _AllResidents.DBFind(True, FinancialEntityList.DBFindEnum.All, 0)
             End If
             Dim Resident As FinancialEntity = _AllResidents.Find(ResidentProperty.EntityID)
             If Resident Is Nothing = False Then
@@ -501,7 +501,7 @@ Public Class ucResidentProperty
 
         ' Only active inventory locations are offered. InventoryEntityID needs a selected item, so
         ' at least one active location is expected.
-        List.DBFind(True, FinancialEntityList.DBFindEnum.FindByEntityGroup, FinancialEntity.EntityGroupEnum.InventoryLocation, True)
+        List.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.InventoryLocation, True)
         For Each Entity In List
             If Entity.IsActive Then
                 Item = New Infragistics.Win.ValueListItem

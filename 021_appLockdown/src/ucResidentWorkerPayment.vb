@@ -28,7 +28,7 @@ Public Class ucResidentWorkerPayment
         InitializeComponent()
     End Sub
     Public Sub Start()
-        _JobPayGrades.DBFind(True, JobPayGradesList.DBFindEnum.FindAll, 0)
+        _JobPayGrades.DBFind(True, JobPayGradesList.DBFindEnum.All, 0)
 
         _Jobs.DBFind(True, ResidentWorkerJobList.DBFindEnum.FindAllFacility, 0, 0)
 
@@ -238,7 +238,7 @@ Public Class ucResidentWorkerPayment
 
         ' This runs a database lookup for every row initialized. Rows are initialized again on
         ' each rebind.
-        _Residents.DBFind(False, FinancialEntityList.DBFindEnum.FindByID, e.Row.Cells("EntityID").Value)
+        _Residents.DBFind(False, FinancialEntityList.DBFindEnum.EntityID, e.Row.Cells("EntityID").Value)
         objResident = _Residents.Find(e.Row.Cells("EntityID").Value)
 
 

@@ -55,7 +55,7 @@ Public Class ucRestrictGroup
     End Sub
 
     Private Sub LoadRestrictionsCombo()
-        _Restrictions.dbfind(RestrictionList.DBFindEnum.GetAll, 0)
+        _Restrictions.dbfind(RestrictionList.DBFindEnum.All, 0)
         _Restrictions.ActivateFilter("", "Name ASC")
 
         For Each restrictionItem As Restriction In _Restrictions
@@ -162,7 +162,7 @@ Public Class ucRestrictGroup
                     If res IsNot Nothing Then
                         If res.Count > 0 Then
                             resAssignments.DBFind(RestrictionAssignmentList.DBFindEnum.GetByRestrictionID, inmateRestriction.RestrictionID)
-                            Exclusions.DBFind(True, RestrictionRuleList.DBFindEnum.GetByRestrictionID, inmateRestriction.RestrictionID)
+                            Exclusions.DBFind(True, RestrictionRuleList.DBFindEnum.ByRestrictionID, inmateRestriction.RestrictionID)
 
 
                             If Not resAssignments Is Nothing AndAlso Not Exclusions Is Nothing Then
@@ -290,12 +290,12 @@ Public Class ucRestrictGroup
             ' into Residents.
             If inmateRestriction.IsManualAssign = True Then
 
-                Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.GetAllByEntityGroupAndRestriction, FinancialEntity.EntityGroupEnum.Residents, 0, 0, PrimaryRestriction, SearchParameterGroup.LogicalOperationEnum.OpAnd)
+                Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.GetAllByEntityGroupAndRestriction, FinancialEntity.EntityGroupEnum.Resident, 0, 0, PrimaryRestriction, SearchParameterGroup.LogicalOperationEnum.OpAnd)
 
             End If
 
             If inmateRestriction.IsAutoAssign = True Then
-                Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.GetAllByEntityGroupAndRestriction, FinancialEntity.EntityGroupEnum.Residents, 0, 0, PrimaryRestriction, False, SearchParameterGroup.LogicalOperationEnum.OpOr, True, True)
+                Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.GetAllByEntityGroupAndRestriction, FinancialEntity.EntityGroupEnum.Resident, 0, 0, PrimaryRestriction, False, SearchParameterGroup.LogicalOperationEnum.OpOr, True, True)
 
             End If
 

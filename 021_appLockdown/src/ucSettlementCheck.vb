@@ -48,10 +48,10 @@ Public Class ucSettlementCheck
 
         If libLockdown.Globals.GlobalSettings.UserOptions.SettlementUseAchSettlements Then
             'ACH entity
-            Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.FindById, libLockdown.Globals.GlobalSettings.UserOptions.SettlementAchFundIdDefault)
+            Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityID, libLockdown.Globals.GlobalSettings.UserOptions.SettlementAchFundIdDefault)
         Else
             'Sweep entity
-            Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.FindById, libLockdown.Globals.GlobalSettings.UserOptions.SweepEntityID)
+            Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityID, libLockdown.Globals.GlobalSettings.UserOptions.SweepEntityID)
         End If
 
         ' Without a sweep or ACH fund nothing is loaded and the screen stays empty.
@@ -354,7 +354,7 @@ Public Class ucSettlementCheck
                     savingsIndex = 0
                     ' Each included resident is appended to the list passed by reference. This
                     ' list is what cmdSave_Click settles.
-                    SettlementEntities.DBFind(False, libLockdown.FinancialEntityList.DBFindEnum.FindById, Row.Cells("EntityID").Value)
+                    SettlementEntities.DBFind(False, libLockdown.FinancialEntityList.DBFindEnum.EntityID, Row.Cells("EntityID").Value)
                     Entity = SettlementEntities.Find(Row.Cells("EntityID").Value)
                     ' Amounts entered in dollars are turned into cents to compare against
                     ' account balances, which are held in cents. For example, 25.50 becomes
@@ -623,7 +623,7 @@ Public Class ucSettlementCheck
                         AmtList.Add(0)
                         AmtList.Add(0)
 
-                        activeEntities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.FindById, balanceAccount.EntityID)
+                        activeEntities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityID, balanceAccount.EntityID)
                         currentEntity = activeEntities(0)
                         ' Counts only savings-type accounts kept at the resident's primary
                         ' bank. Each one limits how much of the matching sub-account can be
@@ -635,7 +635,7 @@ Public Class ucSettlementCheck
                                 ' _Entities. A balance entry is stored only if something is
                                 ' left to move.
                                 If list.Find(currentEntity.EntityID) Is Nothing AndAlso _Entities.Find(currentEntity.EntityID) Is Nothing Then
-                                    _Entities.DBFind(False, libLockdown.FinancialEntityList.DBFindEnum.FindById, currentEntity.EntityID)
+                                    _Entities.DBFind(False, libLockdown.FinancialEntityList.DBFindEnum.EntityID, currentEntity.EntityID)
                                     primaryAccountsList = New libLockdown.AccountList
                                     primaryAccountsList = currentEntity.GetAllResidentSavingsAccounts(False)
 

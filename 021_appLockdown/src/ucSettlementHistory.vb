@@ -28,7 +28,7 @@ Public Class ucSettlementHistory
 
             'If it's a settlement receipt, its destination is where the receipt came from
             Dim TheList As New TransactionList
-            TheList.DBFind(True, TransactionList.DBFindEnum.ByTransactionID, e.Row.Cells("OrigTransactionID").Value)
+            TheList.DBFind(True, TransactionList.DBFindEnum.TransactionByID, e.Row.Cells("OrigTransactionID").Value)
             Dim TheRcpt As Transaction = TheList.Item(0)
             TheBank = GlobalSettings.BankAccountsAll.Find(BankAccountList.FindEnum.ByBankAccountID, TheRcpt.BankAccountID)
             e.Row.Cells("SourceDestination").Value = "From: " & TheBank.AccountName
@@ -108,7 +108,7 @@ Public Class ucSettlementHistory
         Else
 
             Dim TheList As New TransactionList
-            TheList.DBFind(True, TransactionList.DBFindEnum.ByTransactionID, gridTransactions.Selected.Rows(0).Cells("TransactionID").Value)
+            TheList.DBFind(True, TransactionList.DBFindEnum.TransactionByID, gridTransactions.Selected.Rows(0).Cells("TransactionID").Value)
 
             Dim TheTrans As Transaction = TheList.Item(0)
             Dim NewTrans As Long

@@ -19,7 +19,7 @@ Public Class ucSettlementReceipt
 
         ' Runs once per row as the grid initializes it, so each bound row costs one more database
         ' query.
-        transList.DBFind(True, TransactionList.DBFindEnum.dbfTransactionID, e.Row.Cells("TransactionID").Value)
+        transList.DBFind(True, TransactionList.DBFindEnum.TransactionByID, e.Row.Cells("TransactionID").Value)
 
         If transList.Count > 0 Then
             Dim trans As Transaction

@@ -25,8 +25,8 @@ Public Class ucSimpleWorkerPayment
     ''' names and pay in them.
     ''' </summary>
     Public Sub Start()
-        _PayGrades.DBFind(True, JobPayGradesList.DBFindEnum.FindAll, 0)
-        _Jobs.DBFind(True, ResidentWorkerJobList.DBFindEnum.FindAll, 0, 0)
+        _PayGrades.DBFind(True, JobPayGradesList.DBFindEnum.All, 0)
+        _Jobs.DBFind(True, ResidentWorkerJobList.DBFindEnum.All, 0, 0)
         _JobAssignments.DBFind(True, JobAssignmentsList.DBFindEnum.FindAllResidentActiveJobAssignmentsAtFacility, 0, GlobalSettings.CurrentFacility.FacilityID)
         DisplayPayrollGrid()
         LoadJobCombo()
@@ -254,7 +254,7 @@ Public Class ucSimpleWorkerPayment
 
         ' This makes one database lookup per row each time a row initializes, and it overwrites
         ' the shared _Resident field.
-        _Residents.DBFind(True, FinancialEntityList.DBFindEnum.FindByEntityID, e.Row.Cells("EntityID").Value)
+        _Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, e.Row.Cells("EntityID").Value)
         If _Residents.Count > 0 Then
             _Resident = _Residents.Item(0)
             e.Row.Cells("Resident").Value = _Resident.Name

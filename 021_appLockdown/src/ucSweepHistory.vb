@@ -109,7 +109,7 @@ Public Class ucSweepHistory
                 ' reload the transaction
                 T = New TransactionList
                 ' The void check uses a fresh copy from the database, not the grid's cached row.
-                T.DBFind(True, TransactionList.DBFindEnum.FindByTransactionID, Me.gridTransactions.Selected.Rows(0).Cells("TransactionID").Value)
+                T.DBFind(True, TransactionList.DBFindEnum.TransactionByID, Me.gridTransactions.Selected.Rows(0).Cells("TransactionID").Value)
                 Trans = T(0)
                 If Trans.IsVoided Then
                     MsgBox("This item has already been completely voided.", MsgBoxStyle.Exclamation, "Already voided.")

@@ -63,7 +63,7 @@ Partial Class ucTransactionList
                 Dim invoices As New InvoiceList()
                 ' Get the list of invoices applied to transactions to see if it is a vending machine purchase and change
                 ' the display comment if it is.
-                invoices.DBFind(InvoiceList.DBFindEnum.TransactionID, t.InvoiceID)
+                invoices.DBFind(InvoiceList.DBFindEnum.ByTransactionID, t.InvoiceID)
                 If Not invoices Is Nothing Then
                     For Each inv As Invoice In invoices
                         ' Exit For appends the vending note once, even when several vending
@@ -82,7 +82,7 @@ Partial Class ucTransactionList
                     Dim tList As New TransactionList()
                     Dim tMatch As New Transaction()
 
-                    tList.DBFind(True, TransactionList.DBFindEnum.FindVoidsForTransID, t.TransactionID)
+                    tList.DBFind(True, TransactionList.DBFindEnum.VoidsForTransaction, t.TransactionID)
 
                     If Not tList Is Nothing Then
                         ' There should only be one, so there should be no loop here.
@@ -98,7 +98,7 @@ Partial Class ucTransactionList
                     txtVoidComment.Text = ""
                 End If
 
-                Dim detail As TransactionDetail = Transactions.Details.Find(TransactionDetailList.FindEnum.TransactionID, gridTransactions.Selected.Rows(0).Cells("TransactionID").Value)
+                Dim detail As TransactionDetail = Transactions.Details.Find(TransactionDetailList.FindEnum.ByTransactionID, gridTransactions.Selected.Rows(0).Cells("TransactionID").Value)
 
                 If detail IsNot Nothing Then
                     ' The depositor is shown when either part is present. With one part empty, the
@@ -126,7 +126,7 @@ Partial Class ucTransactionList
 
                 ' User is stored for checks
                 Dim u As New UserList()
-                u.DBFind(UserList.DBFindEnum.UserID, gridTransactions.Selected.Rows(0).Cells("UserID").Value)
+                u.DBFind(UserList.DBFindEnum.ByUserID, gridTransactions.Selected.Rows(0).Cells("UserID").Value)
 
                 ' Nothing is returned when the drawer is not cached. The pictures are then hidden
                 ' and the drawer name is left empty.

@@ -101,7 +101,7 @@ Partial Public Class ucTransactionList
                 ' detail record shows "0".
                 If Globals.GlobalSettings.UserOptions.DisplayBookingID = True Then
                     If Globals.GlobalSettings.UserOptions.RequireBookingID = True Then
-                        Det = _Transactions.Details.Find(TransactionDetailList.FindEnum.TransactionID, e.Row.Cells("TransactionID").Value)
+                        Det = _Transactions.Details.Find(TransactionDetailList.FindEnum.ByTransactionID, e.Row.Cells("TransactionID").Value)
                         If Det Is Nothing = False Then
                             e.Row.Cells("BookingID").Value = Det.BookingID
                         Else
@@ -234,7 +234,7 @@ Partial Public Class ucTransactionList
 
             ' A bank account that cannot be found in the global list blocks the fix, unless the
             ' user has AllFuncs.
-            If Globals.GlobalSettings.BankAccounts.Find(BankAccountList.FindEnum.ID, SelectedTransaction.BankAccountID) Is Nothing Then
+            If Globals.GlobalSettings.BankAccounts.Find(BankAccountList.FindEnum.ByID, SelectedTransaction.BankAccountID) Is Nothing Then
                 If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.AllFuncs) Then
                     MsgBox("You do not have access to the bank account required to fix this transaction.")
                     Exit Sub
@@ -267,12 +267,12 @@ Partial Public Class ucTransactionList
                 ' amount released.
                 If SelectedTransaction(tr).BillType = Transaction.BillTypeEnum.MoneyDisbursementPayment AndAlso SelectedTransaction(tr).Type = Transaction.TypeEnum.DebitCard Then
                     Dim DRs As New DebitReleaseList
-                    DRs.DBFind(True, DebitReleaseList.DBFindEnum.TransactionID, SelectedTransaction(tr).TransactionID)
+                    DRs.DBFind(True, DebitReleaseList.DBFindEnum.ByTransactionID, SelectedTransaction(tr).TransactionID)
                     If DRs.Count > 0 Then
                         Dim BalEnt As New FinancialEntityList
                         Dim Bal As Long = 0
                         Dim DR As DebitRelease = DRs(0)
-                        BalEnt.DBFind(True, FinancialEntityList.DBFindEnum.ID, DR.EntityID)
+                        BalEnt.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, DR.EntityID)
                         Dim Ent As FinancialEntity = BalEnt(0)
 
                         Try
@@ -298,7 +298,7 @@ Partial Public Class ucTransactionList
                                 MsgBox("This transaction cannot be voided because the amount of the card differs from the amount originally released.  Please use the 'Receive Money' option to take money off of this card.")
 
                                 Dim CheckAccount As New FinancialEntityList
-                                CheckAccount.DBFind(True, FinancialEntityList.DBFindEnum.ID, SelectedTransaction.SecEntityID)
+                                CheckAccount.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, SelectedTransaction.SecEntityID)
                                 If CheckAccount.Count > 0 Then
                                     Dim Site = CheckAccount.Item(0)
                                     Try
@@ -415,7 +415,7 @@ Partial Public Class ucTransactionList
                     ZeroError = True
                 End If
                 Dim BankAccount As BankAccount
-                BankAccount = BankAccounts.Find(BankAccountList.FindEnum.ID, TL.Item(tr).BankAccountID)
+                BankAccount = BankAccounts.Find(BankAccountList.FindEnum.ByID, TL.Item(tr).BankAccountID)
                 ' A transaction written before the account's lock date is dropped from the
                 ' selection.
                 If (TL.Item(tr).DateWritten < BankAccount.DateLocked) Then

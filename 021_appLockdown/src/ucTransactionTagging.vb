@@ -25,8 +25,8 @@ Public Class ucTransactionTagging
         CreateTagList()
         dtStartDate.Value = Date.Today
         dtEndDate.Value = MaxDayDate(Date.Today)
-        _Entities.DBFind(True, FinancialEntityList.DBFindEnum.GetByGroup, FinancialEntity.EntityGroupEnum.ReceiptFundGroup)
-        _Entities.DBFind(False, FinancialEntityList.DBFindEnum.GetByGroup, FinancialEntity.EntityGroupEnum.BillingFundGroup)
+        _Entities.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.ReceiptFundGroup)
+        _Entities.DBFind(False, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.BillingFundGroup)
 
         ' TranType stays hidden until a load includes credits.
         gridTags.DisplayLayout.Bands(0).Columns("TranType").Hidden = True
@@ -116,13 +116,13 @@ Public Class ucTransactionTagging
                 ' A miss loads just that entity into the shared cache, so later rows for the same
                 ' account do not query again.
                 If Entity Is Nothing Then
-                    _Entities.DBFind(False, FinancialEntityList.DBFindEnum.ByEntityID, e.Row.Cells("SecEntityID").Value)
+                    _Entities.DBFind(False, FinancialEntityList.DBFindEnum.EntityID, e.Row.Cells("SecEntityID").Value)
                     Entity = _Entities.Find(e.Row.Cells("SecEntityID").Value)
                 End If
             Case Else
                 Entity = _Entities.Find(e.Row.Cells("PrimaryEntityID").Value)
                 If Entity Is Nothing Then
-                    _Entities.DBFind(False, FinancialEntityList.DBFindEnum.ByEntityID, e.Row.Cells("PrimaryEntityID").Value)
+                    _Entities.DBFind(False, FinancialEntityList.DBFindEnum.EntityID, e.Row.Cells("PrimaryEntityID").Value)
                     Entity = _Entities.Find(e.Row.Cells("PrimaryEntityID").Value)
                 End If
 
@@ -193,9 +193,9 @@ Public Class ucTransactionTagging
                 ' These lists are read by InitializeRow during binding, so they must be loaded
                 ' before DisplayTransactions.
                 tmpPreQueryPayments.DBFind(True, TransactionList.DBFindEnum.GetByEntityGridQuery, _Fund.EntityID, dtStartDate.Value, MaxDayDate(dtEndDate.Value))
-                tmpTransactions.DBFind(True, TransactionList.DBFindEnum.GetByParentTransactionIDList, tmpPreQueryPayments.BuildParentTransIDList)
+                tmpTransactions.DBFind(True, TransactionList.DBFindEnum.TransactionsByParentTransactionIDList, tmpPreQueryPayments.BuildParentTransIDList)
                 ' This runs after all loads, so the IDs include any credits.
-                tmpParentTransactions.DBFind(True, TransactionList.DBFindEnum.GetByOrigTransactionIDList, _Transactions.BuildTransactionIDList)
+                tmpParentTransactions.DBFind(True, TransactionList.DBFindEnum.TransactionsByOrigTransactionIDList, _Transactions.BuildTransactionIDList)
                 tmpParentTransactions.LoadDetailList()
                 DisplayTransactions()
             End If

@@ -185,7 +185,7 @@ Public Class ucUnclearedChecks
                     ' ticked, the first record found for the configured ID is used.
                     If chkCaptureMoney.Checked Then
                         Dim TempList As New FinancialEntityList
-                        TempList.DBFind(True, FinancialEntityList.DBFindEnum.FindByID, GlobalSettings.UserOptions.GeneralFundID(""))
+                        TempList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, GlobalSettings.UserOptions.GeneralFundID(""))
                         GeneralFund = TempList.Item(0)
 
                     End If

@@ -85,7 +85,7 @@ Public Class ucUserReports
             Dim rpt As New rptSecurityGroupUsers
             Dim Users As New UserList
             Dim UGA As New UserGroupAssignmentList
-            UGA.DBFind(UserGroupAssignmentList.DBFindEnum.GroupID, cmbSecurityGroups.SelectedItem.DataValue)
+            UGA.DBFind(UserGroupAssignmentList.DBFindEnum.ByGroupID, cmbSecurityGroups.SelectedItem.DataValue)
             Users.DBFind(UserList.DBFindEnum.AssignmentListString, UGA.MakeUserAssignmentListString)
             rpt.Title = "Users"
             rpt.SubTitle = "Security Group: " & cmbSecurityGroups.SelectedItem.DisplayText
@@ -122,7 +122,7 @@ Public Class ucUserReports
                 End If
             Else
                 If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ViewAllFacilities) Then
-                    _UserList.DBFind(UserList.DBFindEnum.ActiveUsers, 0)
+                    _UserList.DBFind(UserList.DBFindEnum.AllActiveUsers, 0)
                 Else
                     _UserList.DBFind(UserList.DBFindEnum.FacilityID, Globals.GlobalSettings.CurrentUser.DefaultFacilityID)
                 End If

@@ -48,7 +48,7 @@ Public Class ucVendingLocationDetails
   Private Sub SeedVendLocList(ByVal VendLocationDetails As libLockdown.VendingLocationDetailList)
     _VendLocations.Clear()
     For Each VLD As libLockdown.VendingLocationDetail In VendLocationDetails
-      Dim Prod As libLockdown.Product = _ProductList.Find(libLockdown.ProductList.FindEnum.ProductID, VLD.ProductID)
+      Dim Prod As libLockdown.Product = _ProductList.Find(libLockdown.ProductList.FindEnum.ByProductID, VLD.ProductID)
       Dim VL As New VendLocStruct
       VL.RefID = _VendLocations.Count + 1
       VL.LocDetailID = VLD.VendingLocationDetailID
@@ -173,7 +173,7 @@ Public Class ucVendingLocationDetails
     'load vend locations according to current loaded vending location
     Dim VendLocDetailList As New libLockdown.VendingLocationDetailList
     If Not IsNothing(VendingLoc) Then
-      VendLocDetailList.DBFind(True, libLockdown.VendingLocationDetailList.DBFindEnum.VendingLocationID, VendingLoc.VendingLocationID)
+      VendLocDetailList.DBFind(True, libLockdown.VendingLocationDetailList.DBFindEnum.ByVendingLocationID, VendingLoc.VendingLocationID)
     Else
       'Vending location was not selected, get new vending location info from user and create new Vending location table in db
       Dim frm As New frmGetInfo
@@ -206,7 +206,7 @@ Public Class ucVendingLocationDetails
     ' Relies on the double-click having selected the row, since clicking a cell selects the whole
     ' row.
     Dim RefID As Integer = gridVendingLocationDetails.Selected.Rows(0).Cells("RefID").Value
-    Dim ProductCode As String = _ProductList.Find(libLockdown.ProductList.FindEnum.ProductID, gridVendingLocationDetails.Selected.Rows(0).Cells("ProductID").Value).OrderCode
+    Dim ProductCode As String = _ProductList.Find(libLockdown.ProductList.FindEnum.ByProductID, gridVendingLocationDetails.Selected.Rows(0).Cells("ProductID").Value).OrderCode
     Dim VendRow As String = gridVendingLocationDetails.Selected.Rows(0).Cells("VendRow").Value
     Dim VendCol As String = gridVendingLocationDetails.Selected.Rows(0).Cells("VendCol").Value
     RaiseEvent LocationSelected(RefID, ProductCode, VendRow, VendCol)
@@ -220,7 +220,7 @@ Public Class ucVendingLocationDetails
       If RefID > 0 Then
         EditProduct(RefID, RowVal, ColVal)
       Else
-        Dim Prod As libLockdown.Product = _ProductList.Find(libLockdown.ProductList.FindEnum.OrderCode, ProductCode)
+        Dim Prod As libLockdown.Product = _ProductList.Find(libLockdown.ProductList.FindEnum.ByOrderCode, ProductCode)
         If IsNothing(Prod) Then
           RaiseEvent InvalidProduct(ProductCode)
           Return

@@ -59,7 +59,7 @@ Public Class ucVendingLocationLIst
 
     Private Sub lblEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblEdit.Click
         If gridVendingLocations.Selected.Rows.Count > 0 Then
-            Dim VendLoc As VendingLocation = _VendingLocations.FindByType(VendingLocationList.FindEnum.VendingLocationID, CInt(gridVendingLocations.Selected.Rows(0).Cells("VendingLocationID").Value))
+            Dim VendLoc As VendingLocation = _VendingLocations.FindByType(VendingLocationList.FindEnum.ByVendingLocationID, CInt(gridVendingLocations.Selected.Rows(0).Cells("VendingLocationID").Value))
             ShowVendingLocation(VendLoc)
         Else
             MsgBox("Select a vending machine first.", MsgBoxStyle.Information)
@@ -73,7 +73,7 @@ Public Class ucVendingLocationLIst
     ''' </summary>
     Private Sub lblDelete_Click(sender As Object, e As EventArgs) Handles lblEnable.Click, lblDelete.Click
         If gridVendingLocations.Selected.Rows.Count > 0 Then
-            Dim VendLoc As VendingLocation = _VendingLocations.FindByType(VendingLocationList.FindEnum.VendingLocationID, CInt(gridVendingLocations.Selected.Rows(0).Cells("VendingLocationID").Value))
+            Dim VendLoc As VendingLocation = _VendingLocations.FindByType(VendingLocationList.FindEnum.ByVendingLocationID, CInt(gridVendingLocations.Selected.Rows(0).Cells("VendingLocationID").Value))
             If VendLoc.IsActive = True Then
                 Dim CustVendCheck As FinancialEntityList
                 CustVendCheck = New FinancialEntityList
@@ -84,14 +84,14 @@ Public Class ucVendingLocationLIst
                 ' location, and customers whose detail record names this location. Both lookups
                 ' feed CustVendCheck.
                 If VendMachList.Count > 0 Then
-                    CustVendCheck.DBFind(True, FinancialEntityList.DBFindEnum.FindByEntityIDs, VendMachList.BuildList(VendingMachineList.BuildListEnum.CustomerIDs))
+                    CustVendCheck.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, VendMachList.BuildList(VendingMachineList.BuildListEnum.CustomerIDs))
                 End If
 
                 Dim CustDetList As CustomerDetailList
                 CustDetList = New CustomerDetailList
-                CustDetList.DBFind(False, CustomerDetailList.DBFindEnum.FindByVendingLocationID, VendLoc.VendingLocationID)
+                CustDetList.DBFind(False, CustomerDetailList.DBFindEnum.ByVendingLocationID, VendLoc.VendingLocationID)
                 If CustDetList.Count > 0 Then
-                    CustVendCheck.DBFind(False, FinancialEntityList.DBFindEnum.FindByEntityIDs, CustDetList.BuildList(0))
+                    CustVendCheck.DBFind(False, FinancialEntityList.DBFindEnum.EntityIDList, CustDetList.BuildList(0))
                 End If
 
                 If CustVendCheck.Count > 0 Then
@@ -184,7 +184,7 @@ Public Class ucVendingLocationLIst
                     GlobalSettings.Database.JoinTransaction()
                     newLocName = getLocName.UserInput
                     Dim CurrentLoc As libLockdown.VendingLocation
-                    CurrentLoc = _VendingLocations.FindByType(VendingLocationList.FindEnum.VendingLocationID, CInt(gridVendingLocations.Selected.Rows(0).Cells("VendingLocationID").Value))
+                    CurrentLoc = _VendingLocations.FindByType(VendingLocationList.FindEnum.ByVendingLocationID, CInt(gridVendingLocations.Selected.Rows(0).Cells("VendingLocationID").Value))
                     Dim newLoc As libLockdown.VendingLocation
                     newLoc = CurrentLoc.CopyVendingLocation(newLocName)
                     If ShowVendingLocation(newLoc) Then
@@ -216,9 +216,9 @@ Public Class ucVendingLocationLIst
         Dim CustDet As CustomerDetail
         Dim arrCustList As New List(Of Integer)
 
-        CustDetList.DBFind(CustomerDetailList.DBFindEnum.FindByVendingLocationID, VendLocation.VendingLocationID)
+        CustDetList.DBFind(CustomerDetailList.DBFindEnum.ByVendingLocationID, VendLocation.VendingLocationID)
         For Each CustDet In CustDetList
-            CustList.DBFind(True, FinancialEntityList.DBFindEnum.FindByID, CustDet.EntityID)
+            CustList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, CustDet.EntityID)
             If CustList.Count > 0 Then
                 Cust = CustList.Item(0)
                 Cust.ExportCustomerVendingMachines()
@@ -234,7 +234,7 @@ Public Class ucVendingLocationLIst
             ' Customers already exported through their detail record are skipped here, so no
             ' customer is exported twice by this loop.
             If (From CustID As Integer In arrCustList Where CustID = VendMach.CustomerID).Count = 0 Then
-                CustList.DBFind(True, FinancialEntityList.DBFindEnum.FindByID, VendMach.CustomerID)
+                CustList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, VendMach.CustomerID)
                 If CustList.Count > 0 Then
                     Cust = CustList.Item(0)
                     Cust.ExportCustomerVendingMachines()

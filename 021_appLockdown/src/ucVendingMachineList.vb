@@ -23,7 +23,7 @@ Public Class ucVendingMachineList
     ''' </summary>
     Public Sub LoadMachines(ByVal LoadWeb As Boolean)
 
-        _VendingMachines.DBFind(True, VendingMachineList.DBFindEnum.CustomerID, Customer.EntityID)
+        _VendingMachines.DBFind(True, VendingMachineList.DBFindEnum.ByCustomerID, Customer.EntityID)
         BindVendingMachineGrid(_VendingMachines)
 
         ' This runs after the grid is bound, so a web failure never keeps the database list from
@@ -55,7 +55,7 @@ Public Class ucVendingMachineList
 
         If gridVendingMachines.Selected.Rows.Count > 0 Then
             Dim vmToEdit As VendingMachine
-            vmToEdit = _VendingMachines.FindByType(VendingMachineList.FindEnum.VendingmachineID, CInt(gridVendingMachines.Selected.Rows(0).Cells("VendingMachineID").Value))
+            vmToEdit = _VendingMachines.FindByType(VendingMachineList.FindEnum.ByVendingMachineID, CInt(gridVendingMachines.Selected.Rows(0).Cells("VendingMachineID").Value))
             ShowVendingMachine(vmToEdit)
         Else
             MsgBox("Select a vending machine first.", MsgBoxStyle.Information)
@@ -73,7 +73,7 @@ Public Class ucVendingMachineList
 
             ' The vending machine must be linked to the website before it can be enabled.
             Dim vm As VendingMachine
-            vm = _VendingMachines.FindByType(VendingMachineList.FindEnum.VendingmachineID, CInt(gridVendingMachines.Selected.Rows(0).Cells("VendingMachineID").Value))
+            vm = _VendingMachines.FindByType(VendingMachineList.FindEnum.ByVendingMachineID, CInt(gridVendingMachines.Selected.Rows(0).Cells("VendingMachineID").Value))
             ' GUIDReference is compared as a "D" format string, which is hyphenated with no
             ' braces. An unlinked machine is refused before any flip or save.
             If vm.GUIDReference = Guid.Empty.ToString("D") Then
@@ -146,7 +146,7 @@ Public Class ucVendingMachineList
 
             If frm.ShowDialog("Please enter the name of your new Vending Machine.", "New Vending Machine Name", frmGetInfo.DataType.Text) = Windows.Forms.DialogResult.OK Then
                 Dim newVM As VendingMachine
-                vmToCopy = _VendingMachines.FindByType(VendingMachineList.FindEnum.VendingmachineID, CInt(gridVendingMachines.Selected.Rows(0).Cells("VendingMachineID").Value))
+                vmToCopy = _VendingMachines.FindByType(VendingMachineList.FindEnum.ByVendingMachineID, CInt(gridVendingMachines.Selected.Rows(0).Cells("VendingMachineID").Value))
                 ' The copy goes to the edit dialog like an existing machine. The list reloads only
                 ' when that dialog returns OK.
                 newVM = vmToCopy.CopyVendingMachine(CStr(frm.UserInput))
@@ -198,7 +198,7 @@ Public Class ucVendingMachineList
             Next
 
         Catch ex As Exception
-            EventLogEntry(Me.GetType, String.Format("Error loading vending machines from the website: {0}", ex.Message), EventLogType.Application_Error)
+            EventLogEntry(Me.GetType, String.Format("Error loading vending machines from the website: {0}", ex.Message), EventLogType.Error)
         End Try
 
 

@@ -50,13 +50,14 @@ Public Class ucVisitList
     End Property
 
     ''' <summary>
-    ''' Setting a visitor reloads the list; Nothing empties it.
+    ''' Setting another visitor reloads the list; Nothing empties it.
     ''' </summary>
     Property Visitor() As VisitationLogService.RemoteVisitor
         Get
             Return _Visitor
         End Get
         Set(ByVal Value As VisitationLogService.RemoteVisitor)
+            If Value Is _Visitor Then Exit Property
             _Visitor = Value
             If Not Me.DesignMode Then LoadVisits()
         End Set

@@ -288,12 +288,13 @@ Partial Public Class ucVisitor
                         Case "VisitPrint"
                             RunVisitReport(ViewPrintEnum.Print, _Visitor, Visit)
                         Case "VisitVoid"
-                            Dim Reason As String = InputBox("Why is this visit being voided?", "Fix Visit")
-                            If Reason.Trim.Length > 0 Then
-                                Dim Response As VisitationLogService.wsSaveRemoteTransactionResponse = _WS.VoidVisit(Token, SiteCode, _Visitor.VisitorID, Visit.VisitID.ToString, CInt(GlobalSettings.CurrentUser.UserID), Reason, DateTime.Now, Creds())
-                                If Response.ResultCode <> VisitationLogService.ResultCodes.Success Then MsgBox("The visit could not be voided.  " & Response.Message)
-                                UcVisitList1.LoadVisits()
-                            End If
+                            Dim Main As Form1 = CType(Me.ParentForm, Form1)
+                            Main._ucFixVisits = CType(Main.DisplayStack.ShowScreen(DisplayStack.DisplayScreenEnum.FixVisits, False), ucFixVisits)
+                            Main._ucFixVisits.Visitor = _Visitor
+                            Main._ucFixVisits.Visit = Visit
+                            RemoveHandler Main._ucFixVisits.VisitFixed, AddressOf UcVisitList1.LoadVisits
+                            AddHandler Main._ucFixVisits.VisitFixed, AddressOf UcVisitList1.LoadVisits
+                            Main._ucFixVisits.Start()
                         Case "SignOutVisit"
                             _frmSignOut = New frmSignOutVisit
                             _frmSignOut.Visitor = _Visitor

@@ -59,7 +59,7 @@ Partial Public Class ucVoidTransaction
                 lblMoreInformation.Visible = True
 
                 Dim ul As New libLockdown.UserList
-                ul.DBFind(libLockdown.UserList.DBFindEnum.UserID, gridTransactions.Selected.Rows(0).Cells("UserID").Value)
+                ul.DBFind(libLockdown.UserList.DBFindEnum.ByUserID, gridTransactions.Selected.Rows(0).Cells("UserID").Value)
                 lblUserName.Text = ul(0).DisplayName
 
                 If gridTransactions.Selected.Rows(0).Cells("Type").Value = Transaction.TransactionType.Check Then
@@ -183,11 +183,11 @@ Partial Public Class ucVoidTransaction
             clickedFE = fe
             ' The Account column shows the inmate side: the primary entity, unless it is not an
             ' inmate and the secondary one is.
-            If fe.EntityGroup <> FinancialEntity.EntityGroupEnum.Inmate Then
+            If fe.EntityGroup <> FinancialEntity.EntityGroupEnum.Resident Then
                 _SecEntities.ActivateFilter("EntityID = " & CStr(e.Row.Cells("SecEntityID").Value))
                 If _SecEntities.Count > 0 Then
                     fe = _SecEntities.Item(0)
-                    If fe.EntityGroup = FinancialEntity.EntityGroupEnum.Inmate Then clickedFE = fe
+                    If fe.EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then clickedFE = fe
                 End If
             End If
 
@@ -377,7 +377,7 @@ Partial Public Class ucVoidTransaction
             Dim anyLocked As Boolean = False
             Dim rowBad As Boolean = False
             Dim baList As New BankAccountList
-            baList.DBFind(BankAccountList.DBFindEnum.BankAccountID, "gimme dem accounts")
+            baList.DBFind(BankAccountList.DBFindEnum.ByID, "gimme dem accounts")
 
             For rowIndex = 0 To gridTransactions.Selected.Rows.Count - 1
                 ' The grid row's Index is used as the position in Transactions, so grid rows must

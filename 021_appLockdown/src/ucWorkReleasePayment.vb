@@ -193,7 +193,7 @@ Public Class ucWorkReleasePayment
         ' otherwise the selection is cleared.
         If Entity.IsActive OrElse GlobalSettings.UserOptions.EnablePaychecksClosedResidents Then
             _Entity = Entity
-            _WorkReleases.DBFind(True, WorkSignoutsList.DBFindEnum.FindByEntityID, _Entity.EntityID)
+            _WorkReleases.DBFind(True, WorkSignoutsList.DBFindEnum.ByEntityID, _Entity.EntityID)
             If _WorkReleases.Count > 0 Then
                 ' The first signout's DateOut starts the range and the last signout's DateIn ends
                 ' it, so the list is taken to be in date order.
@@ -229,19 +229,19 @@ Public Class ucWorkReleasePayment
             _EmployerEntity = Entity
 
             Dim l As New CustomerDetailList
-            l.DBFind(CustomerDetailList.DBFindEnum.FindByEntityID, _EmployerEntity.EntityID)
+            l.DBFind(CustomerDetailList.DBFindEnum.ByEntityID, _EmployerEntity.EntityID)
             ' The first detail row found for the employer supplies the interval type.
             _EmployerDetail = l(0)
 
             ' Any other interval type leaves the label text as it was.
             Select Case _EmployerDetail.DeductionRuleIntervalType
-                Case IDeductionRule.IntervalTypeEnum.Hourly
+                Case IDeductionRule.IntervalTypeEnum.Hour
                     lblHoursWorked.Text = "Hours Wkd."
-                Case IDeductionRule.IntervalTypeEnum.Daily
+                Case IDeductionRule.IntervalTypeEnum.Day
                     lblHoursWorked.Text = "Days Wkd."
-                Case IDeductionRule.IntervalTypeEnum.Weekly
+                Case IDeductionRule.IntervalTypeEnum.Week
                     lblHoursWorked.Text = "Weeks Wkd."
-                Case IDeductionRule.IntervalTypeEnum.Monthly
+                Case IDeductionRule.IntervalTypeEnum.Month
                     lblHoursWorked.Text = "Months Wkd."
             End Select
         End If
@@ -262,7 +262,7 @@ Public Class ucWorkReleasePayment
             _WorkReleases.Clear()
             ' ToShortDateString followed by CDate drops the time, so the search range covers whole
             ' days between the two pickers.
-            _WorkReleases.DBFind(True, WorkSignoutsList.DBFindEnum.FindByEntityID, _Entity.EntityID, 0, CDate(CDate(dtStartDate.Text).ToShortDateString), CDate(CDate(dtEnd.Text).ToShortDateString), False)
+            _WorkReleases.DBFind(True, WorkSignoutsList.DBFindEnum.ByEntityID, _Entity.EntityID, 0, CDate(CDate(dtStartDate.Text).ToShortDateString), CDate(CDate(dtEnd.Text).ToShortDateString), False)
 
         End If
         UpdateDisplay()
@@ -270,7 +270,7 @@ Public Class ucWorkReleasePayment
     Private Sub dtEnd_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtEnd.TextChanged
         If _Entity IsNot Nothing Then
             _WorkReleases.Clear()
-            _WorkReleases.DBFind(True, WorkSignoutsList.DBFindEnum.FindByEntityID, _Entity.EntityID, 0, CDate(CDate(dtStartDate.Text).ToShortDateString), CDate(CDate(dtEnd.Text).ToShortDateString), False)
+            _WorkReleases.DBFind(True, WorkSignoutsList.DBFindEnum.ByEntityID, _Entity.EntityID, 0, CDate(CDate(dtStartDate.Text).ToShortDateString), CDate(CDate(dtEnd.Text).ToShortDateString), False)
 
         End If
         UpdateDisplay()
@@ -394,7 +394,7 @@ Public Class ucWorkReleasePayment
                             End If
 
                             If GlobalSettings.UserOptions.WorkReleaseSimplePaychecksEnabled Then
-                                _Employers.DBFind(True, FinancialEntityList.DBFindEnum.FindByEntityID, _EmployerEntity.EntityID)
+                                _Employers.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _EmployerEntity.EntityID)
                             End If
                             ' In simple mode _Employers was reloaded just above to hold only the
                             ' chosen employer, so Payment sees that one employer and not the

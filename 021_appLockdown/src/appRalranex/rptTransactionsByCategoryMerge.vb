@@ -25,11 +25,11 @@ Public Class rptTransactionsByCategoryMerge
     Private _GroupName As String
     Private _Transaction As TransactionsByCategoryReportData
 
-    Public Property Data() As System.Collections.Generic.List(Of libRalranex.TransactionsByCategoryReportData)
+    Public Property Data() As System.Collections.Generic.List(Of libLockdown.TransactionsByCategoryReportData)
         Get
             Return _Data
         End Get
-        Set(ByVal dataIn As System.Collections.Generic.List(Of libRalranex.TransactionsByCategoryReportData))
+        Set(ByVal dataIn As System.Collections.Generic.List(Of libLockdown.TransactionsByCategoryReportData))
             _Data = dataIn
             ' Setting Data restarts reading from the first entry. The list must not change
             ' afterwards, or MoveNext throws InvalidOperationException.
