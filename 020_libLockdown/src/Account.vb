@@ -144,7 +144,7 @@ Public Class Account
 	End Sub
 	Public Function DBAdjust(ByRef Database As clDatabase.Database, ByRef MainTransaction As Transaction, _
 				ByRef CRAccount As Account, ByVal Amount As Long, ByVal Comment As String, ByVal DateWritten As DateTime, ByVal DatePosted As DateTime, _
-				ByVal GUIDReference As String, ByVal ReissueNumber As Long, ByVal OrigTransactionID As Long) As Long
+				Optional ByVal GUIDReference As String = "", Optional ByVal ReissueNumber As Long = 0, Optional ByVal OrigTransactionID As Long = 0) As Long
 		Dim trans As Transaction
 
 		' Only managers may post adjustments, and the check runs before any database transaction

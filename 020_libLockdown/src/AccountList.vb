@@ -24,6 +24,8 @@ Public Class AccountList
         ASSET_RESIDENT_DEBT = 1200
         ASSET_VENDOR_RECEIVABLES = 1300
         ASSET_CUSTOMERSITE_RECEIVABLES = 1400
+        AR_STOP_LOSS_RECV = 1500
+        AR_INTER_ENTITY_AR = 1600
         ASSET_INVENTORY = 1900
         ASSET_RESIDENT_XFER_PENDING = 1998
         ASSET_XFER_PENDING = 1999
@@ -378,7 +380,7 @@ Public Class AccountList
             Case AccountList.AccountType.INCOME_CASH_RECEIPTS, AccountList.AccountType.INCOME_ACH_RECEIPTS, _
                     AccountList.AccountType.EXPENSE_DISBURSEMENTS
                 Select Case SubAccount
-                    Case FinancialEntity.EntityGroupEnum.Fund
+                    Case FinancialEntity.EntityGroupEnum.SiteFund
                         Return "Site Funds"
                     Case FinancialEntity.EntityGroupEnum.Resident
                         Return "Resident Fund"
@@ -1327,7 +1329,7 @@ Public Class AccountList
     ''' leaves out. More than one match throws. No match returns Nothing unless CreateIfNotFound
     ''' is set, in which case the new account is saved with DBNew and returned.
     ''' </summary>
-    Function Find(ByVal Type As AccountType, ByRef Entity As FinancialEntity, ByRef SecEntity As FinancialEntity, ByVal ExtraID As Long, ByVal BankAccountID As Integer, ByVal CreateIfNotFound As Boolean) As Account
+    Function Find(ByVal Type As AccountType, ByRef Entity As FinancialEntity, ByRef SecEntity As FinancialEntity, ByVal ExtraID As Long, ByVal BankAccountID As Integer, Optional ByVal CreateIfNotFound As Boolean = False) As Account
 
         Dim rows() As clDatabase.dsAccounts.AccountsRow
         Dim l As Long = LedgerRef(Type, Entity, SecEntity, ExtraID)

@@ -53,7 +53,7 @@ Public Class AutoTransactionList
         Return New AutoTransaction(_ds)
     End Function
 
-    Public Function DBFind(ByVal Type As DBFindEnum, ByVal Value As Object) As Object
+    Public Function DBFind(ByVal Type As DBFindEnum, Optional ByVal Value As Object = Nothing) As Object
         Return DBFind(Type, Value, Nothing, Nothing)
     End Function
 

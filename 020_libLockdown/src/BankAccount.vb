@@ -101,7 +101,7 @@ Public Class BankAccount
             'The original design allows for multiple accounts on the bank account to be created but 
             'this is not an exposed feature at this time. If you change this design (naming the primaryaccount here) you 
             'will have to relpace all references to the .cashaccount property with the basic account service.
-            Accounts.ActivateFilter("AccountNumber = " & clAccount.LedgerAccountNumbers.CASHONHAND)
+            Accounts.ActivateFilter("AccountNumber = " & AccountList.AccountType.ASSET_BANK_ACCOUNT)
             Dim a As Account = Accounts(0)
             Accounts.DeactivateFilter()
             Return a
@@ -614,7 +614,7 @@ Public Class BankAccount
         ents.ActivateFilter("", "Name ASC")
         For Each ent As FinancialEntity In ents
             Dim al As AccountList = ent.GetAccounts
-            Dim acc As Account = al.Find(AccountList.AccountType.LIABILITY_FUND_BALANCES, ent, Nothing, Nothing, BankAccountID)
+            Dim acc As Account = al.Find(AccountList.AccountType.LIAB_FUND_BALANCE, ent, Nothing, Nothing, BankAccountID)
             If acc.Balance < 0 Then
                 report &= ent.Name & vbCrLf
             End If

@@ -86,7 +86,7 @@ Public Class BankAccountList
 #End Region
 
 #Region "DB Functions"
-    Public Function DBFind(ByVal Type As DBFindEnum, ByVal Value As Object) As Object
+    Public Function DBFind(ByVal Type As DBFindEnum, Optional ByVal Value As Object = Nothing) As Object
         Return DBFind(Type, Value, False)
     End Function
     ''' <summary>

@@ -507,8 +507,8 @@ Public Class CashDrawer
     ''' </summary>
     Public Sub LoadAccounts()
         If _Accounts Is Nothing Then _Accounts = New AccountList
-        _Accounts.DBFindAccount(True, AccountList.AccountType.CashDrawer, Nothing, Nothing, LedgerReference, BankAccountID, True)
-        _Accounts.DBFindAccount(False, AccountList.AccountType.OverShort, Nothing, Nothing, LedgerReference, BankAccountID, True)
+        _Accounts.DBFindAccount(True, AccountList.AccountType.ASSET_CASH_DRAWER, Nothing, Nothing, LedgerReference, BankAccountID, True)
+        _Accounts.DBFindAccount(False, AccountList.AccountType.EXPENSE_CASH_OVERSHORT, Nothing, Nothing, LedgerReference, BankAccountID, True)
     End Sub
 
     Public Function PrimaryAccount() As Account

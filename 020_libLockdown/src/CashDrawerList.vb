@@ -54,7 +54,7 @@ Public Class CashDrawerList
         Return New CashDrawer(_ds)
     End Function
 
-    Public Function DBFind(ByVal Type As DBFindEnum, ByVal Value As Object)
+    Public Function DBFind(ByVal Type As DBFindEnum, Optional ByVal Value As Object = Nothing)
         DBFind(Type, Value, False)
     End Function
 

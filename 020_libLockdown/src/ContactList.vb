@@ -93,7 +93,7 @@ Public Class ContactList
                 db.DBSelectQuery(ClearRecords, _ds, DataAdapter)
         End Select
     End Function
-    Function DBFind(ByVal Type As DBFindEnum, ByVal Value As Object)
+    Function DBFind(ByVal Type As DBFindEnum, Optional ByVal Value As Object = Nothing)
         DBFind(True, Type, Value)
     End Function
     Function DBFind(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, ByVal Value As Object)

@@ -318,7 +318,7 @@ Public Class DatabaseInitializer
 
             If GlobalSettings.UserOptions.LockdownAutoUpdatingEnabled("") Then
                 Select Case ProcessType
-                    Case Update.ProcessTypes.None
+                    Case Update.ProcessTypes.Unspecified
                     Case Else
                         Dim oUpdate As Update = Update.GetUpdater(ProcessType)
                         If oUpdate.UpdateRequired Then

@@ -7,6 +7,7 @@ Public Class DisbursementType
         Check
         CashFromDrawerCheck
         ACH
+        DueToCounty
     End Enum
 
     Public Const MaxType As Integer = 3

@@ -58,7 +58,7 @@ Public Class FacilityList
     ''' <summary>
     ''' This overload always applies the current user's access restriction.
     ''' </summary>
-    Public Function DBFind(type As DBFindEnum, Value As Object) As Object
+    Public Function DBFind(type As DBFindEnum, Optional Value As Object = Nothing) As Object
         Return DBFind(type, Value, False)
     End Function
     Public Function DBFind(type As DBFindEnum, Value As Object, BypassUserRestriction As Boolean) As Object

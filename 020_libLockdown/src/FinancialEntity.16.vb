@@ -325,6 +325,17 @@ Partial Public Class FinancialEntity
 			Return BillInternal(ParentTrans, .PayToEntity, .NonTaxableAmount, .TaxableAmount, .Comment, .Type, .BankAccountID, .InvoiceID, .DateWritten, .DatePosted, .GUIDReference, .ReissueNumber, .OrigTransactionID, .CreditOrigTransID, .AttemptCollection, .AutoTransactionID, .FullPayment, .IgnoreNSF, .SalesTaxInPrice, .TaxPercent, 0, .IgnoreMinCommBal, .IsMergeBill, .RestrictionCheck, 0, 0)
 		End With
 	End Function
+	''' <summary>
+	''' The short form the imports and conversions call: the bill, its payee, amount, comment, type
+	''' and bank account, with the invoice and dates optional (now when left out); every other
+	''' argument takes the BillInternalParameters default.
+	''' </summary>
+	Public Function BillInternal(Optional ByVal ParentTrans As Transaction = Nothing, Optional ByVal PayToEntity As FinancialEntity = Nothing, Optional ByVal Amount As Long = 0, Optional ByVal Comment As String = "", Optional ByVal Type As Transaction.BillTypeEnum = Transaction.BillTypeEnum.SalesFees, Optional ByVal OverrideBankAccountID As Integer = 0, Optional ByVal InvoiceID As Long = 0, Optional ByVal DateWritten As DateTime = Nothing, Optional ByVal DatePosted As DateTime = Nothing) As Long
+		Dim Parameters As New BillInternalParameters With {.PayToEntity = PayToEntity, .NonTaxableAmount = Amount, .Comment = Comment, .Type = Type, .BankAccountID = OverrideBankAccountID, .InvoiceID = InvoiceID}
+		If DateWritten <> Nothing Then Parameters.DateWritten = DateWritten
+		If DatePosted <> Nothing Then Parameters.DatePosted = DatePosted
+		Return BillInternal(ParentTrans, Parameters)
+	End Function
 	Public Function BillInternal(ByVal ParentTrans As Transaction, ByVal PayToEntity As FinancialEntity, ByVal Amount As Long, ByVal Comment As String, ByVal Type As Transaction.BillTypeEnum, ByVal OverrideBankAccountID As Integer, ByVal InvoiceID As Long, ByVal DateWritten As DateTime, ByVal DatePosted As DateTime, ByVal GUIDReference As String, ByVal ReissueNumber As Long, ByVal OrigTransactionID As Long, ByVal CreditOrigTransID As Long, ByVal AttemptCollection As Boolean, ByVal AutoTransactionID As Long, ByVal FullPayment As Boolean, ByVal IgnoreNSF As Boolean, ByVal RCheck As RestrictionCheck, ByVal JobAssignmentID As Integer) As Long
 		' Amount goes in as the nontaxable part with TaxPercent -1.0, so no tax is charged and the
 		' billed total equals Amount. A negative Amount throws in CalculateTaxAmounts.

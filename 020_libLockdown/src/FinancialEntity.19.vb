@@ -81,7 +81,7 @@ Partial Public Class FinancialEntity
 
             'Main transaction 
             PayrollTrans = New Transaction
-            PayrollTrans.Type = TransactionType.Payroll
+            PayrollTrans.Type = Transaction.TransactionType.Payroll
             PayrollTrans.DateWritten = DateWritten
             PayrollTrans.DatePosted = DatePosted
             PayrollTrans.IsPosted = True
@@ -327,7 +327,7 @@ Partial Public Class FinancialEntity
             Globals.GlobalSettings.Database.JoinTransaction()
 
             Dim ComboParent As New Transaction
-            ComboParent.Type = TransactionType.ComboTransaction
+            ComboParent.Type = Transaction.TransactionType.ComboTransaction
             ComboParent.ComboType = ComboTypeEnum.BillCombo
             ComboParent.CommentOrig = Comment
             ComboParent.PrimaryEntityID = EntityID
@@ -381,7 +381,7 @@ Partial Public Class FinancialEntity
                 FinancialEntities.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, Transactions.BuildPrimaryEntityIDList)
                 'Multiple residents, make a seperate transaction for each collection from each resident that must be paid.
                 Dim ComboParent As New Transaction
-                ComboParent.Type = TransactionType.ComboTransaction
+                ComboParent.Type = Transaction.TransactionType.ComboTransaction
                 ComboParent.ComboType = ComboTypeEnum.AvgPayrollBalCollect
                 ComboParent.DatePosted = DatePosted
                 ComboParent.DateWritten = DateWritten
@@ -420,8 +420,8 @@ Partial Public Class FinancialEntity
         Transactions.DBFind(False, TransactionList.DBFindEnum.AllACHDepositsByEntity, EntityID, 0, StartDate, EndDate)
 
         For Each Trans As Transaction In Transactions
-            If (Trans.Type = TransactionType.Add OrElse Trans.Type = TransactionType.ACHDeposit) OrElse _
-               (Trans.Type = TransactionType.Bill AndAlso _
+            If (Trans.Type = Transaction.TransactionType.Add OrElse Trans.Type = Transaction.TransactionType.ACHDeposit) OrElse _
+               (Trans.Type = Transaction.TransactionType.Bill AndAlso _
                 (Trans.BillType = BillTypeEnum.GiftCardDeposit OrElse _
                  Trans.BillType = BillTypeEnum.ResidentPay OrElse _
                  Trans.BillType = BillTypeEnum.ResidentPayroll OrElse _
@@ -555,14 +555,14 @@ Partial Public Class FinancialEntity
 
                     ' Merges, releases and closings collect regardless of the income threshold.
                     If MainTransaction IsNot Nothing AndAlso _
-                       (MainTransaction.Type = TransactionType.ResidentMerge OrElse _
-                        MainTransaction.Type = TransactionType.ResidentRelease OrElse _
-                        MainTransaction.Type = TransactionType.CloseEntity OrElse _
-                        MainTransaction.Type = TransactionType.ResidentReleaseReissue OrElse _
-                        MainTransaction.Type = TransactionType.ReleaseGroup OrElse _
-                        MainTransaction.Type = TransactionType.CloseEntityReissue OrElse _
-                        MainTransaction.Type = TransactionType.CloseChildAccount OrElse _
-                        MainTransaction.Type = TransactionType.CloseChildAccountReissue) Then
+                       (MainTransaction.Type = Transaction.TransactionType.ResidentMerge OrElse _
+                        MainTransaction.Type = Transaction.TransactionType.ResidentRelease OrElse _
+                        MainTransaction.Type = Transaction.TransactionType.CloseEntity OrElse _
+                        MainTransaction.Type = Transaction.TransactionType.ResidentReleaseReissue OrElse _
+                        MainTransaction.Type = Transaction.TransactionType.ReleaseGroup OrElse _
+                        MainTransaction.Type = Transaction.TransactionType.CloseEntityReissue OrElse _
+                        MainTransaction.Type = Transaction.TransactionType.CloseChildAccount OrElse _
+                        MainTransaction.Type = Transaction.TransactionType.CloseChildAccountReissue) Then
                         CanCollect = True
                     End If
 
@@ -640,7 +640,7 @@ Partial Public Class FinancialEntity
 
                         ' On a plain release, funds without CollectOnRelease receive nothing,
                         ' whatever was computed above.
-                        If MainTransaction.Type = TransactionType.ResidentRelease AndAlso Not PayToFund.CollectOnRelease Then PayAmount = 0
+                        If MainTransaction.Type = Transaction.TransactionType.ResidentRelease AndAlso Not PayToFund.CollectOnRelease Then PayAmount = 0
 
                         If PayAmount > 0 Then
                             ' TotalPaid grows by what was actually paid. Each later bill's

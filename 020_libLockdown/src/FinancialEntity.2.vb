@@ -635,13 +635,13 @@ Partial Public Class FinancialEntity
 
     Public Function GetCashReceiptAccount(BankAccountID As Integer) As Account
         'Get Payments received from the resident (cash residue)
-        Return GetAccounts().Find(AccountList.AccountType.CASH_RECEIPT_PAYMENT, Me, Nothing, EntityGroup, BankAccountID, True)
+        Return GetAccounts().Find(AccountList.AccountType.INCOME_CASH_RECEIPTS, Me, Nothing, EntityGroup, BankAccountID, True)
 
     End Function
 
     Public Function GetACHDepositAccount(BankAccountID As Integer) As Account
         'Get Payments received from the resident (cash residue)
-        Return GetAccounts().Find(AccountList.AccountType.ACH_DEPOSIT, Me, Nothing, EntityGroup, BankAccountID, True)
+        Return GetAccounts().Find(AccountList.AccountType.INCOME_ACH_RECEIPTS, Me, Nothing, EntityGroup, BankAccountID, True)
 
     End Function
 
@@ -649,7 +649,7 @@ Partial Public Class FinancialEntity
         Dim acct As Account
 
         If (Me.EntityGroup = EntityGroupEnum.Resident) Then
-            acct = GetAccounts.Find(AccountList.AccountType.AR_RESIDENT_BALANCES, Me, OweToEntity, 0, 0, True)
+            acct = GetAccounts.Find(AccountList.AccountType.ASSET_RESIDENT_DEBT, Me, OweToEntity, 0, 0, True)
         ElseIf (Me.EntityGroup = EntityGroupEnum.SiteFund) Then
             ' When OweToEntity is a resident, a site fund uses the stop-loss receivable; otherwise
             ' it uses the inter-entity receivable. OweToEntity must not be Nothing on this path.
@@ -659,9 +659,9 @@ Partial Public Class FinancialEntity
                 acct = GetAccounts.Find(AccountList.AccountType.AR_INTER_ENTITY_AR, Me, OweToEntity, 0, 0, True)
             End If
         ElseIf (Me.EntityGroup = EntityGroupEnum.Vendor) Then
-            acct = GetAccounts.Find(AccountList.AccountType.AR_VENDOR_DEBT_ACCOUNT, Me, OweToEntity, 0, 0, True)
+            acct = GetAccounts.Find(AccountList.AccountType.ASSET_VENDOR_RECEIVABLES, Me, OweToEntity, 0, 0, True)
         ElseIf (Me.EntityGroup = EntityGroupEnum.CustomerSite) Then
-            acct = GetAccounts.Find(AccountList.AccountType.AR_CUSTOMERSITE_DEBT_ACCOUNT, Me, OweToEntity, 0, 0, True)
+            acct = GetAccounts.Find(AccountList.AccountType.ASSET_CUSTOMERSITE_RECEIVABLES, Me, OweToEntity, 0, 0, True)
         End If
 
         ' Any group outside the four leaves acct as Nothing and ends in this exception.
@@ -693,9 +693,9 @@ Partial Public Class FinancialEntity
             If ExcludeString.Length > 0 Then
                 ' Resident debt accounts carry the owed site fund's LedgerReference in
                 ' SubAccountKey, which is what the exclude list holds.
-                searchStr = "AccountNumber = " & AccountList.AccountType.AR_RESIDENT_BALANCES & " AND SubAccountKey NOT IN (" & ExcludeString & ")"
+                searchStr = "AccountNumber = " & AccountList.AccountType.ASSET_RESIDENT_DEBT & " AND SubAccountKey NOT IN (" & ExcludeString & ")"
             Else
-                searchStr = "AccountNumber = " & AccountList.AccountType.AR_RESIDENT_BALANCES
+                searchStr = "AccountNumber = " & AccountList.AccountType.ASSET_RESIDENT_DEBT
             End If
             ' The filter is applied to the shared GetAccounts() list. Every branch calls
             ' DeactivateFilter after summing so later users of the list see all rows.
@@ -719,7 +719,7 @@ Partial Public Class FinancialEntity
 
             GetAccounts().DeactivateFilter()
         ElseIf Me.EntityGroup = EntityGroupEnum.Vendor Then
-            GetAccounts().ActivateFilter("AccountNumber = " & AccountList.AccountType.AR_VENDOR_DEBT_ACCOUNT,
+            GetAccounts().ActivateFilter("AccountNumber = " & AccountList.AccountType.ASSET_VENDOR_RECEIVABLES,
                   "", DataViewRowState.CurrentRows)
 
             For Each acct In GetAccounts()
@@ -728,7 +728,7 @@ Partial Public Class FinancialEntity
 
             GetAccounts().DeactivateFilter()
         ElseIf (Me.EntityGroup = EntityGroupEnum.CustomerSite) Then
-            GetAccounts().ActivateFilter("AccountNumber = " & AccountList.AccountType.AR_CUSTOMERSITE_DEBT_ACCOUNT,
+            GetAccounts().ActivateFilter("AccountNumber = " & AccountList.AccountType.ASSET_CUSTOMERSITE_RECEIVABLES,
                   "", DataViewRowState.CurrentRows)
 
             For Each acct In GetAccounts()
@@ -752,7 +752,7 @@ Partial Public Class FinancialEntity
 
         Select Case Me.EntityGroup
             Case EntityGroupEnum.Resident
-                Dim searchStr As String = "AccountNumber = " & AccountList.AccountType.AR_RESIDENT_BALANCES
+                Dim searchStr As String = "AccountNumber = " & AccountList.AccountType.ASSET_RESIDENT_DEBT
 
                 GetAccounts().ActivateFilter(searchStr, "", DataViewRowState.CurrentRows)
 

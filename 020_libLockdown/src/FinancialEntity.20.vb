@@ -51,15 +51,15 @@ Partial Public Class FinancialEntity
             objAccChanges = New clDatabase.AccountChanges
             objAccChangeAccounts = New AccountList
             objAccChanges.SinceDate = CheckDate
-            objAccChanges.LoadChangesByAccountID(Globals.GlobalSettings.Database, False, 0, 0, AccountList.AccountType.EntityAcct, EntityID)
-            objAccChangeAccounts.DBFindByEntityAcctNumber(True, Me, AccountList.AccountType.EntityAcct)
+            objAccChanges.LoadChangesByAccountID(Globals.GlobalSettings.Database, False, 0, 0, AccountList.AccountType.LIAB_RESIDENT_BALANCES, EntityID)
+            objAccChangeAccounts.DBFindByEntityAcctNumber(True, Me, AccountList.AccountType.LIAB_RESIDENT_BALANCES)
         End If
 
         For Each bankAccount In Globals.GlobalSettings.BankAccountsAll
             objBalance += GetResidentAccountBalance(ResidentBalanceType.ResidentBalanceTypeEnum.Main, bankAccount.BankAccountID, SearchAccounts)
             If objAccChanges Is Nothing Then
             Else
-                objAccount = objAccChangeAccounts.Find(AccountList.AccountType.EntityAcct, Me, Nothing, ResidentBalance.Main, bankAccount.BankAccountID)
+                objAccount = objAccChangeAccounts.Find(AccountList.AccountType.LIAB_RESIDENT_BALANCES, Me, Nothing, ResidentBalanceType.ResidentBalanceTypeEnum.Main, bankAccount.BankAccountID)
                 ' Backs the changes since CheckDate out of the current balance. If the current
                 ' balance is 5000 and the net change since then is 2000, the balance on CheckDate
                 ' is 3000. When this bank has no such account, the balance is still added but
@@ -71,7 +71,7 @@ Partial Public Class FinancialEntity
                 objBalance += GetResidentAccountBalance(ResidentBalanceType.ResidentBalanceTypeEnum.Savings, bankAccount.BankAccountID, SearchAccounts)
                 If objAccChanges Is Nothing Then
                 Else
-                    objAccount = objAccChangeAccounts.Find(AccountList.AccountType.EntityAcct, Me, Nothing, ResidentBalance.Savings, bankAccount.BankAccountID)
+                    objAccount = objAccChangeAccounts.Find(AccountList.AccountType.LIAB_RESIDENT_BALANCES, Me, Nothing, ResidentBalanceType.ResidentBalanceTypeEnum.Savings, bankAccount.BankAccountID)
                     If objAccount Is Nothing Then Else objBalance = objBalance - objAccChanges.GetBalanceChangeByID(objAccount.AccountID, objAccount.IsDebitBalance)
                 End If
             End If
@@ -80,7 +80,7 @@ Partial Public Class FinancialEntity
                 objBalance += GetResidentAccountBalance(ResidentBalanceType.ResidentBalanceTypeEnum.SavingsSecondary, bankAccount.BankAccountID, SearchAccounts)
                 If objAccChanges Is Nothing Then
                 Else
-                    objAccount = objAccChangeAccounts.Find(AccountList.AccountType.EntityAcct, Me, Nothing, ResidentBalance.SavingsSecondary, bankAccount.BankAccountID)
+                    objAccount = objAccChangeAccounts.Find(AccountList.AccountType.LIAB_RESIDENT_BALANCES, Me, Nothing, ResidentBalanceType.ResidentBalanceTypeEnum.SavingsSecondary, bankAccount.BankAccountID)
                     If objAccount Is Nothing Then Else objBalance = objBalance - objAccChanges.GetBalanceChangeByID(objAccount.AccountID, objAccount.IsDebitBalance)
                 End If
             End If
@@ -89,7 +89,7 @@ Partial Public Class FinancialEntity
                 objBalance += GetResidentAccountBalance(ResidentBalanceType.ResidentBalanceTypeEnum.SavingsMedical, bankAccount.BankAccountID, SearchAccounts)
                 If objAccChanges Is Nothing Then
                 Else
-                    objAccount = objAccChangeAccounts.Find(AccountList.AccountType.EntityAcct, Me, Nothing, ResidentBalance.SavingsMedical, bankAccount.BankAccountID)
+                    objAccount = objAccChangeAccounts.Find(AccountList.AccountType.LIAB_RESIDENT_BALANCES, Me, Nothing, ResidentBalanceType.ResidentBalanceTypeEnum.SavingsMedical, bankAccount.BankAccountID)
                     If objAccount Is Nothing Then Else objBalance = objBalance - objAccChanges.GetBalanceChangeByID(objAccount.AccountID, objAccount.IsDebitBalance)
                 End If
             End If

@@ -16,6 +16,7 @@ Partial Public Class FinancialEntity
         Vendor
         Resident
         CustomerSite
+        Customer = CustomerSite
         Employer
         Inventory
         Bondsman

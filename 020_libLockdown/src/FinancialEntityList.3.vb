@@ -420,7 +420,7 @@ Partial Public Class FinancialEntityList
                     Dim ExportCelltraxFile As Boolean = False
                     Dim CelltraxExportDetailsPopulated As Boolean = False
                     Select Case Globals.GlobalSettings.UserOptions.CurrentLANDAVELInterface()
-                        Case libSoltaVia.TFFileIOBase.Interfaces.Portage
+                        Case TFFileIOBase.Interfaces.Portage
                             ' Portage uses the resident's release date from the interface, when
                             ' one was recorded, for both the payment and posting dates. Otherwise
                             ' both stay at now.
@@ -431,13 +431,13 @@ Partial Public Class FinancialEntityList
                             ' Automatic payment refunds are turned off for these interfaces
                             ' whatever AutoPaymentRefundEnabled says.
                             ACHActive = False
-                        Case libSoltaVia.TFFileIOBase.Interfaces.ComputerArts,
-                             libSoltaVia.TFFileIOBase.Interfaces.KCDS,
-                             libSoltaVia.TFFileIOBase.Interfaces.SyvaRa
+                        Case TFFileIOBase.Interfaces.ComputerArts,
+                             TFFileIOBase.Interfaces.KCDS,
+                             TFFileIOBase.Interfaces.SyvaRa
                             'Do not push outstanding funds to LANDAVEL, we don't have a refunds landavel file
 
                             ACHActive = False
-                        Case libSoltaVia.TFFileIOBase.Interfaces.TFGeneric
+                        Case TFFileIOBase.Interfaces.TFGeneric
                             'RMS Case 15526
                             Dim Exceeded As Integer
 
@@ -505,7 +505,7 @@ Partial Public Class FinancialEntityList
                                 ' For PTS the configured release actions are not executed. Only
                                 ' the debt letter event is created, and only when the option is on
                                 ' and the total debt is above zero.
-                                Case libSoltaVia.TFFileIOBase.Interfaces.PTS
+                                Case TFFileIOBase.Interfaces.PTS
                                     'PTS only, BRS 12-21-09.xxx - When auto closing via LANDAVEL file we need to set the first debt letter date so
                                     'the inmate portal displays the dialog box when they logon.
                                     If Globals.GlobalSettings.UserOptions.DebtLetterOnAutoClose() Then
@@ -610,5 +610,13 @@ Partial Public Class FinancialEntityList
             If fe.PhonePassword > 0 Then returnList.Add(fe.PhonePassword)
         Next
         Return returnList
+    End Function
+    Public Function BuildEntityIDListString() As String
+        ' "(-1,id,id...)" for an InList search; -1 keeps the list valid when it is empty.
+        Dim sList As String = "(-1"
+        For Each fe As FinancialEntity In Me
+            sList &= "," & fe.EntityID
+        Next
+        Return sList & ")"
     End Function
 End Class

@@ -370,7 +370,7 @@ Partial Public Class FinancialEntityList
         DBFind(ClearRecords, Type, Value1, Value2, Nothing, bAddUserRestriction)
     End Sub
 
-    Public Function DBFind(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, ByVal Value As Object) As Object
+    Public Function DBFind(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, Optional ByVal Value As Object = Nothing) As Object
         DBFind(ClearRecords, Type, Value, False)
     End Function
 

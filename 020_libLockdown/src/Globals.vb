@@ -209,7 +209,7 @@ Public Class Globals
             If UserOptions.EnableCashDrawerStashing Then
                 Stash = New TransactionList
                 Stash.DBFind(False, TransactionList.DBFindEnum.UncountedCashByDrawer, TargetDrawer.CashDrawerID)
-                Total = Stash(0)
+                Total = TransactionList.DBSum(TransactionList.DBSumEnum.UncountedCashByDrawer, TargetDrawer.CashDrawerID, Nothing, Nothing)
             Else
                 Total = TargetDrawer.PrimaryAccount.Balance
             End If
@@ -852,7 +852,7 @@ Public Class Globals
 
     Public Sub LoadSiteVendors()
         SiteVendors = New FinancialEntityList
-        SiteVendors.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, EntityGroupEnum.SiteVendor)
+        SiteVendors.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, EntityGroupEnum.Vendor)
     End Sub
 
     ''' <summary>

@@ -1098,7 +1098,7 @@ Public Class InvoiceDetailList
                     db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.NotNull, SearchParameter.OrderCriteriaEnum.Ascending)
                     ' Both IsVendOrder tests belong to select group 1, covering rows where the
                     ' flag is 0 and rows where it is null.
-                    db.AddSelectGroup(1)
+                    db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
                     db.AddSelectParameter("IsVendOrder", 0, SearchParameter.ParamTestEnum.Equal, , , 1)
                     db.AddSelectParameter("IsVendOrder", Nothing, SearchParameter.ParamTestEnum.Null, , , 1)
                     db.DBSelectQuery(ClearRecords, _ds, dataadapter)
@@ -1115,7 +1115,7 @@ Public Class InvoiceDetailList
                     db.DBSelectQuery(ClearRecords, _ds, dataadapter, 1)
                 Else
                     db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.NotNull, SearchParameter.OrderCriteriaEnum.Ascending)
-                    db.AddSelectGroup(1)
+                    db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
                     db.AddSelectParameter("IsVendOrder", 0, SearchParameter.ParamTestEnum.Equal, , , 1)
                     db.AddSelectParameter("IsVendOrder", Nothing, SearchParameter.ParamTestEnum.Null, , , 1)
                     db.DBSelectQuery(ClearRecords, _ds, dataadapter)

@@ -203,7 +203,7 @@ Public Class InvoiceList
         Dim Val As Object = DBFind(type, Value, AddBankAccountRestriction)
     End Function
 
-    Public Overloads Function DBFind(ByVal Type As DBFindEnum, ByVal Value As Object) As Object
+    Public Overloads Function DBFind(ByVal Type As DBFindEnum, Optional ByVal Value As Object = Nothing) As Object
         Dim Val As Object = DBFind(Type, Value, False)
 
     End Function

@@ -62,7 +62,7 @@ Public Class PaymentPlanList
     End Enum
 
     Public Function DBFind(ByVal ClearRecords As Boolean, _
-            ByVal Type As DBFindEnum, ByVal Value As Object)
+            ByVal Type As DBFindEnum, Optional ByVal Value As Object = Nothing)
         Dim db As Database = GlobalSettings.Database
         Dim da As IDbDataAdapter = GlobalSettings.Database.TableAdapters.PaymentPlan.DataAdapter
 

@@ -112,7 +112,7 @@ Public Class ResidentEventList
         Return New ResidentEvent(_ds)
     End Function
 
-    Public Function DBFind(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, ByVal Value As Object)
+    Public Function DBFind(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, Optional ByVal Value As Object = Nothing)
         ' The default window runs from 1/1/1900 up to MaxDayDate(DateNow). This overload therefore
         ' never returns events posted after that upper bound.
         Return DBFind(ClearRecords, Type, Value, #1/1/1900#, MaxDayDate(DateNow))

@@ -99,7 +99,7 @@ Public Class ResidentPropertyList
                     .AddJoinParameter("ResidentProperty.EntityID", "Entities.EntityID")
 
                     .AddSelectParameter("PropertyGroupID", Value, SearchParameter.ParamTestEnum.Equal)
-                    .AddSelectGroup(1)
+                    .AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
 
                     .AddSelectParameter("DateReleased", "1/1/1800", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 1)
                     ' Group 2 is joined under group 1 with OR. An item qualifies when DateReleased

@@ -60,7 +60,7 @@ Public Class RestrictionList
         ActiveWithPriorityLvlIncludeSpecifiedID = 22
         ActiveByIDList = 19
     End Enum
-    Function dbfind(ByVal Type As DBFindEnum, ByVal Value As Object) As Object
+    Function dbfind(ByVal Type As DBFindEnum, Optional ByVal Value As Object = Nothing) As Object
         ' This overload always clears the list before the query.
         dbfind(True, Type, Value)
     End Function
@@ -96,7 +96,7 @@ Public Class RestrictionList
                 DB.AddSelectParameter("FacilityID", Value)
                 ' Passing only an order criterion with no value sorts the result by Name without
                 ' filtering on it.
-                DB.AddSelectParameter("Name", OrderCriteria:=SearchParameter.OrderCriteriaEnum.Ascending)
+                DB.AddSelectParameter("Name", 0, clDatabase.SearchParameter.ParamTestEnum.NoTest, Order:=SearchParameter.OrderCriteriaEnum.Ascending)
                 DB.DBSelectQuery(ClearRecords, _ds, DBAdapter)
             Case DBFindEnum.ByName
                 DB.DBSelectQuery(ClearRecords, _ds, DBAdapter, "Name", Value)
@@ -110,7 +110,7 @@ Public Class RestrictionList
                 DB.AddSelectParameter("IsActive", "1")
                 DB.AddSelectParameter("AutoPostEnabled", "1")
                 ' start of OR conditional
-                DB.AddSelectGroup(GroupID:=1, LogicalOperation:=SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                DB.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
                 ' The two FacilityID tests in group 1 are joined by OR, so rows with FacilityID 0
                 ' come back along with the given facility's rows.
                 DB.AddSelectParameter("FacilityID", Value, GroupID:=1)
@@ -119,13 +119,13 @@ Public Class RestrictionList
             Case DBFindEnum.ActiveWithBankAccountIDSpecified
                 DB.AddSelectParameter("IsActive", "1")
                 ' start of OR conditional
-                DB.AddSelectGroup(GroupID:=1, LogicalOperation:=SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                DB.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
                 DB.AddSelectParameter("PrimaryBankAccount", 0, SearchParameter.ParamTestEnum.GreaterThan, GroupID:=1)
                 DB.AddSelectParameter("PrimarySavingsAccount", 0, SearchParameter.ParamTestEnum.GreaterThan, GroupID:=1)
                 DB.DBSelectQuery(ClearRecords, _ds, DBAdapter)
             Case DBFindEnum.AllNoCommunicationRestrictions
                 ' start of OR conditional
-                DB.AddSelectGroup(GroupID:=1, LogicalOperation:=SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                DB.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
                 DB.AddSelectParameter("NoCommunication", "1", GroupID:=1)
                 DB.AddSelectParameter("NoVideoCommunication", "1", GroupID:=1)
                 DB.DBSelectQuery(ClearRecords, _ds, DBAdapter)
@@ -160,7 +160,7 @@ Public Class RestrictionList
             Case DBFindEnum.ActiveWithPriorityLvl
                 DB.AddSelectParameter("IsActive", "1")
                 ' Sorts highest priority first.
-                DB.AddSelectParameter("PriorityLvl", "0", SearchParameter.ParamTestEnum.GreaterThan, OrderCriteria:=SearchParameter.OrderCriteriaEnum.Descending)
+                DB.AddSelectParameter("PriorityLvl", "0", SearchParameter.ParamTestEnum.GreaterThan, Order:=SearchParameter.OrderCriteriaEnum.Descending)
                 DB.DBSelectQuery(ClearRecords, _ds, DBAdapter)
             Case DBFindEnum.ActiveWithPriorityLvlIncludeSpecifiedID
                 Dim SpecifiedID As Long = 0
@@ -169,10 +169,10 @@ Public Class RestrictionList
                 ' is inactive or has no priority. If Value does not parse as a number, SpecifiedID
                 ' stays 0 and the test becomes RestrictionID = 0.
                 DB.AddSelectParameter("IsActive = 1 And PriorityLvl > 0 Or RestrictionID = " & SpecifiedID, 0, SearchParameter.ParamTestEnum.Passthrough)
-                DB.AddSelectParameter("PriorityLvl", OrderCriteria:=SearchParameter.OrderCriteriaEnum.Descending)
+                DB.AddSelectParameter("PriorityLvl", 0, clDatabase.SearchParameter.ParamTestEnum.NoTest, Order:=SearchParameter.OrderCriteriaEnum.Descending)
                 DB.DBSelectQuery(ClearRecords, _ds, DBAdapter)
             Case DBFindEnum.AllWithPriorityLvl
-                DB.AddSelectParameter("PriorityLvl", "0", SearchParameter.ParamTestEnum.GreaterThan, OrderCriteria:=SearchParameter.OrderCriteriaEnum.Descending)
+                DB.AddSelectParameter("PriorityLvl", "0", SearchParameter.ParamTestEnum.GreaterThan, Order:=SearchParameter.OrderCriteriaEnum.Descending)
                 DB.DBSelectQuery(ClearRecords, _ds, DBAdapter)
             Case DBFindEnum.AllWithPriorityLvlIncludeSpecifiedID
                 Dim SpecifiedID As Long = 0
@@ -180,7 +180,7 @@ Public Class RestrictionList
                 ' A Value that does not parse as a number leaves SpecifiedID at 0, so only rows
                 ' with PriorityLvl above 0 come back unless a row has ID 0.
                 DB.AddSelectParameter("PriorityLvl > 0 Or RestrictionID = " & SpecifiedID, 0, SearchParameter.ParamTestEnum.Passthrough)
-                DB.AddSelectParameter("PriorityLvl", OrderCriteria:=SearchParameter.OrderCriteriaEnum.Descending)
+                DB.AddSelectParameter("PriorityLvl", 0, clDatabase.SearchParameter.ParamTestEnum.NoTest, Order:=SearchParameter.OrderCriteriaEnum.Descending)
                 DB.DBSelectQuery(ClearRecords, _ds, DBAdapter)
         End Select
     End Function
@@ -198,7 +198,7 @@ Public Class RestrictionList
                 DB.AddSelectParameter("IsActive", "1")
                 AddAutoPostDay(DB, Value1)
                 ' start of OR conditional
-                DB.AddSelectGroup(GroupID:=1, LogicalOperation:=SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                DB.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
                 ' As in the single-value overload, rows with FacilityID 0 are returned alongside
                 ' those for the facility in Value2.
                 DB.AddSelectParameter("FacilityID", Value2, GroupID:=1)

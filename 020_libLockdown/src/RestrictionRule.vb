@@ -1254,7 +1254,7 @@ Public Class RestrictionRule
                 ' A preloaded account list avoids a query per resident. If the primary account
                 ' is not found there, the balance is read from the database instead.
                 If SearchAccounts IsNot Nothing Then
-                    Dim a As Account = SearchAccounts.Find(AccountList.AccountType.eAccount, Resident, Nothing, 1, Resident.PrimaryBankAccountID, False)
+                    Dim a As Account = SearchAccounts.Find(AccountList.AccountType.LIAB_RESIDENT_BALANCES, Resident, Nothing, 1, Resident.PrimaryBankAccountID, False)
                     If a IsNot Nothing Then
                         lBalance = a.Balance
                     Else

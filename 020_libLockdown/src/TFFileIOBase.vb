@@ -260,6 +260,7 @@ Public MustInherit Class TFFileIOBase
     Tac10
     JailTrackerV2
     TFGeneric
+    SyvaRa
   End Enum
 
   Structure SharedFolderKeys

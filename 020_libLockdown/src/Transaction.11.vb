@@ -97,7 +97,7 @@ Partial Public Class Transaction
         If (CaptureFund IsNot Nothing) Then
             'setup fund list for billing
             FundEntities = New FinancialEntityList
-            FundEntities.DBFind(, FinancialEntityList.DBFindEnum.EntityIDList, Checks.BuildPrimaryEntityIDList)
+            FundEntities.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, Checks.BuildPrimaryEntityIDList)
 
         End If
 
@@ -114,7 +114,7 @@ Partial Public Class Transaction
                     ' The void just created is reloaded so the capture bill can be parented to it.
                     ' The capture then bills the check's owner for the check amount into
                     ' CaptureFund.
-                    Captures.DBFind(, TransactionList.DBFindEnum.TransactionByID, CheckVoidID)
+                    Captures.DBFind(True, TransactionList.DBFindEnum.TransactionByID, CheckVoidID)
                     Capture = Captures.Item(0)
 
                     CaptureEntity = FundEntities.Find(Check.PrimaryEntityID)
@@ -287,7 +287,7 @@ Partial Public Class Transaction
         ' Every existing fee bill for this bond is voided and the collected amount is reset to 0,
         ' so the new fee must be collected again from the start.
         Bonds = New TransactionList
-        Bonds.DBFind(, TransactionList.DBFindEnum.BondFeesForBondID, TransactionID)
+        Bonds.DBFind(True, TransactionList.DBFindEnum.BondFeesForBondID, TransactionID)
 
         Try
             Globals.GlobalSettings.Database.JoinTransaction()
@@ -295,7 +295,7 @@ Partial Public Class Transaction
                 If (VFees.IsVoided = False) Then VFees.Void(Nothing, "Void on Bond Fee Change")
             Next
 
-            Details.DBFind(, TransactionDetailList.DBFindEnum.ByTransactionID, TransactionID)
+            Details.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, TransactionID)
             If (Details.Count = 0) Then Throw New BondException("Could not find detail for bond.")
 
             Detail = Details.Item(0)
@@ -305,7 +305,7 @@ Partial Public Class Transaction
             ' The bond is reloaded from the database and updated there. This instance's own
             ' IsCleared is not changed.
             Dim B As New TransactionList
-            B.DBFind(, TransactionList.DBFindEnum.TransactionByID, TransactionID)
+            B.DBFind(True, TransactionList.DBFindEnum.TransactionByID, TransactionID)
             Bond = B.Item(0)
             ' For a bondsman-paid bond the principal is already settled, so whether the bond is
             ' cleared depends only on the new fee being zero.
@@ -351,7 +351,7 @@ Partial Public Class Transaction
         Dim VFees, Bond As Transaction
 
         Bonds = New TransactionList
-        Bonds.DBFind(, TransactionList.DBFindEnum.SecondBondFeesForBondID, TransactionID)
+        Bonds.DBFind(True, TransactionList.DBFindEnum.SecondBondFeesForBondID, TransactionID)
 
         Try
             Globals.GlobalSettings.Database.JoinTransaction()
@@ -359,7 +359,7 @@ Partial Public Class Transaction
                 If (VFees.IsVoided = False) Then VFees.Void(Nothing, "Void on Additional Bond Fee Change")
             Next
 
-            Details.DBFind(, TransactionDetailList.DBFindEnum.ByTransactionID, TransactionID)
+            Details.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, TransactionID)
             If (Details.Count = 0) Then Throw New BondException("Could not find detail for bond.")
 
             Detail = Details.Item(0)
@@ -367,7 +367,7 @@ Partial Public Class Transaction
             Detail.SecondBondFeeCollected = 0
 
             Dim B As New TransactionList
-            B.DBFind(, TransactionList.DBFindEnum.TransactionByID, TransactionID)
+            B.DBFind(True, TransactionList.DBFindEnum.TransactionByID, TransactionID)
             Bond = B.Item(0)
             If Detail.BondStatus = TransactionDetail.BondStatuses.BondsmanPay Then
                 If NewAmount = 0 Then
@@ -419,7 +419,7 @@ Partial Public Class Transaction
 
         Dim Details As New TransactionDetailList, Detail As TransactionDetail
 
-        Details.DBFind(, TransactionDetailList.DBFindEnum.ByTransactionID, TransactionID)
+        Details.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, TransactionID)
         If (Details.Count = 0) Then Throw New Exception("Could not find detail for bond transaction.")
         Detail = Details.Item(0)
 
@@ -431,7 +431,7 @@ Partial Public Class Transaction
 
         'Collect info about bond account
         Dim AccountList As New FinancialEntityList
-        AccountList.DBFind(, FinancialEntityList.DBFindEnum.EntityID, SecEntityID)
+        AccountList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, SecEntityID)
         If (AccountList.Count = 0) Then Throw New Exception("Could not find agency associated with bond")
         Dim Account As FinancialEntity = AccountList.Item(0)
 
@@ -444,7 +444,7 @@ Partial Public Class Transaction
 
             Dim Transactions As New TransactionList
             Transactions.LoadDetailList()
-            Transactions.DBFind(, TransactionList.DBFindEnum.TransactionByID, CheckTransID)
+            Transactions.DBFind(True, TransactionList.DBFindEnum.TransactionByID, CheckTransID)
             Dim Check As Transaction = Transactions.Item(0)
             ' The check detail points back to the bond, and the bond's refund total grows. Once
             ' that total equals ClrAmount, ValidateBondForRefund rejects further refunds.
@@ -480,7 +480,7 @@ Partial Public Class Transaction
                 ' the database.
                 If (Me.Detail Is Nothing) Then
                     Dim details As New TransactionDetailList
-                    details.DBFind(, TransactionDetailList.DBFindEnum.ByTransactionID, TransactionID)
+                    details.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, TransactionID)
                     If details.Count = 0 Then
                         Message = "Could not find detail for bond."
                         Return False
@@ -538,9 +538,9 @@ Partial Public Class Transaction
         Dim EntityList As New FinancialEntityList
         ' IDs that are not positive or not found are passed on as Nothing. A Nothing parent leaves
         ' ParentTransactionID unset.
-        If ParentTransID > 0 Then Transactions.DBFind(, TransactionList.DBFindEnum.TransactionByID, ParentTransID)
+        If ParentTransID > 0 Then Transactions.DBFind(True, TransactionList.DBFindEnum.TransactionByID, ParentTransID)
         If Transactions.Count > 0 Then BondsmanPayment = Transactions.Item(0)
-        EntityList.DBFind(, FinancialEntityList.DBFindEnum.EntityID, BondsmanID)
+        EntityList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, BondsmanID)
         Dim Bondsman As FinancialEntity
         If EntityList.Count > 0 Then Bondsman = EntityList.Item(0)
 
@@ -573,7 +573,7 @@ Partial Public Class Transaction
 
         'get Bond Detail
         Dim Details As New TransactionDetailList
-        Details.DBFind(, TransactionDetailList.DBFindEnum.ByTransactionID, TransactionID)
+        Details.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, TransactionID)
         If Details.Count = 0 Then Throw New Exception("Could not find detail for Bond")
 
         Dim BondDetail = Details.Item(0)
@@ -632,7 +632,7 @@ Partial Public Class Transaction
 
                 'Get the detail for the bond
                 Dim details As New TransactionDetailList
-                details.DBFind(, TransactionDetailList.DBFindEnum.ByTransactionID, Bond.TransactionID)
+                details.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, Bond.TransactionID)
                 Dim Detail As TransactionDetail = details.Item(0)
 
                 ' Payments are refused on cancelled bonds and on bondsman-paid bonds whose fees
@@ -649,11 +649,11 @@ Partial Public Class Transaction
 
                 'get main bond fund
                 Dim fundlist As New FinancialEntityList
-                fundlist.DBFind(, FinancialEntityList.DBFindEnum.EntityID, Bond.SecEntityID)
+                fundlist.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Bond.SecEntityID)
                 Dim fund As FinancialEntity = fundlist.Item(0)
 
                 Dim entitylist As New FinancialEntityList
-                entitylist.DBFind(, FinancialEntityList.DBFindEnum.EntityID, Bond.PrimaryEntityID)
+                entitylist.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Bond.PrimaryEntityID)
 
                 Dim BondPaymentAmount As Integer
                 If Detail.BondPercentDeposit = True Then
@@ -766,7 +766,7 @@ Partial Public Class Transaction
                         'Engage and take the fee (if any)
                         If NewBondFee > 0 Then
                             Dim BondFeeList As New FinancialEntityList
-                            BondFeeList.DBFind(, FinancialEntityList.DBFindEnum.EntityID, Globals.GlobalSettings.UserOptions.BondFeeFundID(""))
+                            BondFeeList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Globals.GlobalSettings.UserOptions.BondFeeFundID(""))
                             If (BondFeeList.Count = 0) Then Throw New BondException("Fee collection attempted, but no fee fund specified")
                             ' The "C" suffix keeps this fee bill's GUID reference different from
                             ' the principal bill's reference, which uses GUIDReference as given.
@@ -779,7 +779,7 @@ Partial Public Class Transaction
                         'Engage and take the Additional fee(if any)
                         If NewSecondBondFee > 0 Then
                             Dim BondFeeList As New FinancialEntityList
-                            BondFeeList.DBFind(, FinancialEntityList.DBFindEnum.EntityID, Globals.GlobalSettings.UserOptions.SecondBondFeeFundID(""))
+                            BondFeeList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Globals.GlobalSettings.UserOptions.SecondBondFeeFundID(""))
                             If (BondFeeList.Count = 0) Then Throw New BondException("Additional Fee collection attempted, but no additional fee fund specified")
                             ' The "C2" suffix keeps the second fee bill's reference different from
                             ' both the principal bill and the fee 1 bill.
@@ -840,7 +840,7 @@ Partial Public Class Transaction
             Globals.GlobalSettings.Database.JoinTransaction()
 
             Dim details As New TransactionDetailList
-            details.DBFind(, TransactionDetailList.DBFindEnum.ByTransactionID, TransactionID)
+            details.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, TransactionID)
             Dim detail As TransactionDetail = details.Item(0)
             detail.BondStatus = TransactionDetail.BondStatuses.CancelledOnRelease
             detail.DBUpdate()

@@ -216,6 +216,7 @@ Partial Public Class Transaction
         Check
         Debit
         Split
+        Deposit
     End Enum
 
     'DO NOT RE-ORDER! Must update the following in scheduler code as well: ImportCredit.vb, Settings.vb

@@ -28,7 +28,7 @@ Partial Public Class TransactionList
 
             .AddJoinParameter("Transactions.TransactionID", "TransactionDetails.TransactionID")
 
-            .AddSelectParameter("TransactionType", TransactionType.CustomerInvoice, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
+            .AddSelectParameter("TransactionType", Transaction.TransactionType.CustomerInvoice, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
             .AddSelectParameter("IsVoided", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
             .AddSelectParameter("IsPosted", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
             ' CustomerIDs is passed as one preformatted string, not a collection of IDs.
@@ -77,10 +77,10 @@ Partial Public Class TransactionList
                     .AddSelectParameter("PrimaryEntityID", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 1)
                     .AddSelectParameter("SecEntityID", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 1)
                     ' These type exclusions sit outside group 1, so they apply to every row.
-                    .AddSelectParameter("TransactionType", TransactionType.OpenEntity, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None)
-                    .AddSelectParameter("TransactionType", TransactionType.OpenChildAccount, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None)
-                    .AddSelectParameter("TransactionType", TransactionType.CloseEntity, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None)
-                    .AddSelectParameter("TransactionType", TransactionType.ResidentRelease, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None)
+                    .AddSelectParameter("TransactionType", Transaction.TransactionType.OpenEntity, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None)
+                    .AddSelectParameter("TransactionType", Transaction.TransactionType.OpenChildAccount, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None)
+                    .AddSelectParameter("TransactionType", Transaction.TransactionType.CloseEntity, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None)
+                    .AddSelectParameter("TransactionType", Transaction.TransactionType.ResidentRelease, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None)
                     ' TestDontCare adds no filter here. It only orders by DatePosted, newest
                     ' first.
                     .AddSelectParameter("DatePosted", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Descending)
@@ -101,14 +101,14 @@ Partial Public Class TransactionList
                     ' with a leading comma. The result is one string such as "(-1,a,b,...)"
                     ' holding the eight status-change types.
                     sb.Append("(-1")
-                    sb.Append("," & TransactionType.CloseEntity)
-                    sb.Append("," & TransactionType.ClosePhoneAccount)
-                    sb.Append("," & TransactionType.OpenEntity)
-                    sb.Append("," & TransactionType.OpenPhoneAccount)
-                    sb.Append("," & TransactionType.ResidentRelease)
-                    sb.Append("," & TransactionType.ResidentReturn)
-                    sb.Append("," & TransactionType.NewMedia)
-                    sb.Append("," & TransactionType.OldMedia)
+                    sb.Append("," & Transaction.TransactionType.CloseEntity)
+                    sb.Append("," & Transaction.TransactionType.ClosePhoneAccount)
+                    sb.Append("," & Transaction.TransactionType.OpenEntity)
+                    sb.Append("," & Transaction.TransactionType.OpenPhoneAccount)
+                    sb.Append("," & Transaction.TransactionType.ResidentRelease)
+                    sb.Append("," & Transaction.TransactionType.ResidentReturn)
+                    sb.Append("," & Transaction.TransactionType.NewMedia)
+                    sb.Append("," & Transaction.TransactionType.OldMedia)
                     sb.Append(")")
 
 
@@ -131,14 +131,14 @@ Partial Public Class TransactionList
                 Case TransactionList.DBFindEnum.MostRecentStatusTransactionsBeforeTransID
                     Dim sb = New Text.StringBuilder()
                     sb.Append("(-1")
-                    sb.Append("," & TransactionType.CloseEntity)
-                    sb.Append("," & TransactionType.ClosePhoneAccount)
-                    sb.Append("," & TransactionType.OpenEntity)
-                    sb.Append("," & TransactionType.OpenPhoneAccount)
-                    sb.Append("," & TransactionType.ResidentRelease)
-                    sb.Append("," & TransactionType.ResidentReturn)
-                    sb.Append("," & TransactionType.NewMedia)
-                    sb.Append("," & TransactionType.OldMedia)
+                    sb.Append("," & Transaction.TransactionType.CloseEntity)
+                    sb.Append("," & Transaction.TransactionType.ClosePhoneAccount)
+                    sb.Append("," & Transaction.TransactionType.OpenEntity)
+                    sb.Append("," & Transaction.TransactionType.OpenPhoneAccount)
+                    sb.Append("," & Transaction.TransactionType.ResidentRelease)
+                    sb.Append("," & Transaction.TransactionType.ResidentReturn)
+                    sb.Append("," & Transaction.TransactionType.NewMedia)
+                    sb.Append("," & Transaction.TransactionType.OldMedia)
                     sb.Append(")")
 
                     ' This uses less-than-or-equal, so the given transaction itself can be

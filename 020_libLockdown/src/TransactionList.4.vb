@@ -50,7 +50,7 @@ Partial Public Class TransactionList
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.Bill)
                     ' Group 1 holds the alternative DebtNumber tests. The bill-type test, the join
                     ' and the subquery stay outside the group.
-                    .AddSelectGroup(1)
+                    .AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
                     .AddSelectParameter("TransactionDetails.DebtNumber", 0, ParamTestEnum.GreaterThan, , , 1)
                     .AddSelectParameter("TransactionDetails.DebtNumber", 0, ParamTestEnum.NotEqual, , , 1)
                     ' Only bills whose ID appears as OrigTransactionID on some transaction with an
@@ -93,7 +93,7 @@ Partial Public Class TransactionList
                     ' Read together, groups 1 to 3 form: (uncancelled releases posted in the
                     ' window) OR (children whose parent release was posted in the window). The
                     ' window runs from Value2 to Value3.
-                    .AddSelectGroup(1)
+                    .AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
 
                     ' Group 2 nests under group 1. And_ makes its members all required, which
                     ' gives one full release condition.
@@ -136,7 +136,7 @@ Partial Public Class TransactionList
 
                     ' The target account may be either Value1 or Value2, so two accounts can be
                     ' settled in one load.
-                    .AddSelectGroup(1)
+                    .AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
                     .AddSelectParameter("TargetBankAccountID", Value1, , , , 1)
                     .AddSelectParameter("TargetBankAccountID", Value2, , , , 1)
                     .DBSelectQuery(ClearRecords, _ds, Adapter)
@@ -153,7 +153,7 @@ Partial Public Class TransactionList
                 Case DBFindEnum.BillsByPrimaryAndSecEntities
                     ' Both Bill and BillVoid rows qualify. No IsVoided filter is applied, so
                     ' voided bills are returned as well.
-                    .AddSelectGroup(1)
+                    .AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
 
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.Bill, , , , 1)
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.BillVoid, , , , 1)
@@ -244,7 +244,7 @@ Partial Public Class TransactionList
                 Case DBFindEnum.AllCashDrawerTransactionsInList
 
                     ' Group 1 lets any of the four cash drawer types match.
-                    .AddSelectGroup(1)
+                    .AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
 
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.Add, , , , 1)
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.AddVoid, , , , 1)
@@ -267,7 +267,7 @@ Partial Public Class TransactionList
 
 
                 Case DBFindEnum.AllCashDisbursementsInList
-                    .AddSelectGroup(1)
+                    .AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.CashDisbursement, , , , 1)
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.CashDisbursementVoid, , , , 1)
                     If Value1 > 0 Then
@@ -291,7 +291,7 @@ Partial Public Class TransactionList
                     .DBSelectQuery(ClearRecords, _ds, Adapter)
 
                 Case DBFindEnum.AllMoneyReceiptsCashDrawerInList
-                    .AddSelectGroup(1)
+                    .AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.Add, , , , 1)
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.AddVoid, , , , 1)
                     If Value1 > 0 Then
@@ -312,7 +312,7 @@ Partial Public Class TransactionList
 
                     ' A payment qualifies if its original transaction is in the Value2 list, or if
                     ' it cleared on or after Value3.
-                    .AddSelectGroup(1)
+                    .AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
                     .AddSelectParameter("OrigTransactionID", Value2, ParamTestEnum.InList, , , 1)
                     .AddSelectParameter("DateCleared", Value3, ParamTestEnum.GreaterThanOrEqual, , , 1)
 
@@ -331,7 +331,7 @@ Partial Public Class TransactionList
 
                     ' The entity test covers both sides of the payment. The clearing window,
                     ' Value2 to Value3, is inclusive.
-                    .AddSelectGroup(1)
+                    .AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
                     .AddSelectParameter("PrimaryEntityID", Value1, , , , 1)
                     .AddSelectParameter("SecEntityID", Value1, , , , 1)
 
@@ -353,7 +353,7 @@ Partial Public Class TransactionList
                 Case DBFindEnum.TaggedAndScheduledBills
                     ' A bill qualifies if it is tagged or if it has an AutoTransactionID. Neither
                     ' is required on its own.
-                    .AddSelectGroup(1)
+                    .AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
                     .AddSelectParameter("IsVoided", 0)
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.Bill)
                     .AddSelectParameter("Tag", 0, ParamTestEnum.GreaterThan, , , 1)
@@ -369,7 +369,7 @@ Partial Public Class TransactionList
                     ' Read as: (scheduled date from Value1 to Value2) OR (ID in the Value3 list),
                     ' limited to entity Value4 on either side. This lets listed bills through
                     ' whatever their schedule date is.
-                    .AddSelectGroup(1)
+                    .AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
                     .AddSelectGroup(2, 1, LogicalOperationEnum.AndOperation)
 
                     .AddSelectParameter("ScheduledPaymentDate", Value1, ParamTestEnum.GreaterThanOrEqual, , , 2)
@@ -442,7 +442,7 @@ Partial Public Class TransactionList
                     ' Read together: Add or ACHDeposit, or a Bill whose AddType is one of the
                     ' deposit kinds in group 3. Group 4 then requires Value1 as the primary or
                     ' secondary entity.
-                    .AddSelectGroup(1)
+                    .AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
                     .AddSelectGroup(2, 1, LogicalOperationEnum.AndOperation)
                     ' Group 3 sits under group 2 with no operator given, so its AddType values act
                     ' as alternatives.
@@ -467,7 +467,7 @@ Partial Public Class TransactionList
 
 
                 Case DBFindEnum.AllResidentACHDepositsInCashDrawerList
-                    .AddSelectGroup(1)
+                    .AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
 
                     .AddJoinParameter("Transactions.PrimaryEntityID", "Entities.EntityID")
                     ' The join makes EntityGroup refer to the entity on the primary side.
@@ -554,7 +554,7 @@ Partial Public Class TransactionList
                     .DBSelectQuery(True, _ds, Adapter)
 
                 Case DBFindEnum.ChildTransactions_WithPrimaryOrSecEntity_DateWrittenDesc
-                    .AddSelectGroup(1)
+                    .AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
                     ' The parent filter sits outside group 1, so it always applies. Only the
                     ' primary-or-secondary entity test is an alternative.
                     .AddSelectParameter("ParentTransactionID", Value1, ParamTestEnum.InList)
@@ -608,7 +608,7 @@ Partial Public Class TransactionList
                     End If
 
                 Case DBFindEnum.BillPaymentsAndVoidsInvolvingEntityID
-                    .AddSelectGroup(1)
+                    .AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
                     .AddSelectParameter("PrimaryEntityID", Value1, , , , 1)
                     .AddSelectParameter("SecEntityID", Value1, , , , 1)
                     .AddSelectGroup(2)

@@ -51,7 +51,7 @@ Public Class UserList
         ATMLogin = 20
         ActiveGroupsAssignedToUser = 21
     End Enum
-    Public Overloads Function DBFind(ByVal Type As DBFindEnum, ByVal Value As Object) As Object
+    Public Overloads Function DBFind(ByVal Type As DBFindEnum, Optional ByVal Value As Object = Nothing) As Object
         ' This overload always clears the list first.
         Me.DBFind(True, Type, Value)
     End Function

@@ -208,14 +208,14 @@ Partial Public Class UserOptions
 		Get
 			If ControlName.Length > 0 Then ControlHash.Add(ControlName, "WorkReleasePayDebtDefault")
 			' The three work release options pass False after the database on read and
-			' UseGlobalReg:=False on save, while the other options leave both at their defaults.
+			' the site-wide, all-users flags on save, while the other options leave both at their defaults.
 			' If one side changes, change the other as well, so that a value is read back from the
 			' same place it was saved.
 			Return _Registry.GetSettingDB("WorkReleasePayDebtDefault", "True", GlobalSettings.Database, False)
 		End Get
 		Set(ByVal Value As Boolean)
             ' This matches the False passed in the getter above.
-            _Registry.SaveSettingDB("WorkReleasePayDebtDefault", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database, UseGlobalReg:=False)
+            _Registry.SaveSettingDB("WorkReleasePayDebtDefault", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
         End Set
 	End Property
 
@@ -225,7 +225,7 @@ Partial Public Class UserOptions
 			Return _Registry.GetSettingDB("WorkReleaseDeductionsEnabled", "False", GlobalSettings.Database, False)
 		End Get
 		Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("WorkReleaseDeductionsEnabled", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database, UseGlobalReg:=False)
+            _Registry.SaveSettingDB("WorkReleaseDeductionsEnabled", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
         End Set
 	End Property
 
@@ -235,7 +235,7 @@ Partial Public Class UserOptions
 			Return _Registry.GetSettingDB("WorkReleaseSimplePaychecksEnabled", "False", GlobalSettings.Database, False)
 		End Get
 		Set(ByVal Value As Boolean)
-            _Registry.SaveSettingDB("WorkReleaseSimplePaychecksEnabled", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database, UseGlobalReg:=False)
+            _Registry.SaveSettingDB("WorkReleaseSimplePaychecksEnabled", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, Database:=GlobalSettings.Database)
         End Set
 	End Property
 

@@ -234,7 +234,7 @@ Partial Public Class UserOptions
 	Public Property DefaultCashReceiptType(Optional ByVal ControlName As String = "") As Transaction.AddTypeEnum
 		Get
 			If ControlName.Length > 0 Then ControlHash.Add(ControlName, "DefaultCashReceiptType")
-			Return _Registry.GetSettingDB("DefaultCashReceiptType", Transaction.AddTypeEnum.CashReceipt, Globals.GlobalSettings.Database)
+			Return _Registry.GetSettingDB("DefaultCashReceiptType", Transaction.AddTypeEnum.Cash, Globals.GlobalSettings.Database)
 		End Get
 		Set(ByVal Value As Transaction.AddTypeEnum)
 			' This and the next two setters pass False, False where most settings here pass True,

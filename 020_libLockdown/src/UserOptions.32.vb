@@ -82,7 +82,7 @@ Partial Public Class UserOptions
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, "SpillmanWS46Password")
 
             Dim encryptedPassword As String
-            encryptedPassword = _Registry.GetSettingDB("SpillmanWS46Password", , Globals.GlobalSettings.Database, True)
+            encryptedPassword = _Registry.GetSettingDB("SpillmanWS46Password", "", Globals.GlobalSettings.Database, True)
             If encryptedPassword.Trim.Length > 0 Then
                 Return Encryption.Decrypt(encryptedPassword, "")
             Else

@@ -23,11 +23,11 @@ Partial Public Class UserOptions
                 ' An Unspecified priority on the stored setting is sent as Database_User_Setup.
                 SharedDocument.Update(Value, SharedDocument.GenericTemplateFileNames.CheckSignatureImage, SharedDocument.FileTypes.GenericTemplate, If(oPriority = Registry.Priority.NoneAssigned, Registry.Priority.User, oPriority))
             End If
-            _Registry.SaveSettingDB("CheckSignatureImagePath", Value, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, database:=Globals.GlobalSettings.Database, isSharedDirectory:=True)
+            _Registry.SaveSettingDB("CheckSignatureImagePath", Value, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, database:=Globals.GlobalSettings.Database)
 
         End Set
         Get
-            Return _Registry.GetSettingDB("CheckSignatureImagePath", Database:=Globals.GlobalSettings.Database, isSharedDirectory:=True)
+            Return _Registry.GetSettingDB("CheckSignatureImagePath", Database:=Globals.GlobalSettings.Database)
         End Get
     End Property
 
@@ -44,13 +44,13 @@ Partial Public Class UserOptions
                 Dim oPriority As Registry.Priority = Me.CheckLogoImagePriority
                 SharedDocument.Update(Value, SharedDocument.GenericTemplateFileNames.CheckLogoImage, SharedDocument.FileTypes.GenericTemplate, If(oPriority = Registry.Priority.NoneAssigned, Registry.Priority.User, oPriority))
             End If
-            _Registry.SaveSettingDB("CheckLogoImagePath", Value, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, database:=Globals.GlobalSettings.Database, isSharedDirectory:=True)
+            _Registry.SaveSettingDB("CheckLogoImagePath", Value, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, database:=Globals.GlobalSettings.Database)
         End Set
         Get
             ' ControlHash must already hold a Hashtable whenever a non-empty ControlName is passed
             ' to any getter.
             If ControlName.Length > 0 Then Me.ControlHash.Add(ControlName, "CheckLogoImagePath")
-            Return _Registry.GetSettingDB("CheckLogoImagePath", Database:=Globals.GlobalSettings.Database, isSharedDirectory:=True)
+            Return _Registry.GetSettingDB("CheckLogoImagePath", Database:=Globals.GlobalSettings.Database)
         End Get
     End Property
 
@@ -186,7 +186,7 @@ Partial Public Class UserOptions
         Set(value As Integer)
             ' The key carries the current print group, e.g. group 2 gives "CheckLastInBatch2".
             ' Changing CheckPrintGroup therefore switches which counter is read and written.
-            _Registry.SaveSettingDB("CheckLastInBatch" + Me.CheckPrintGroup().ToString, value, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, UserSpecific:=True, database:=Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDB("CheckLastInBatch" + Me.CheckPrintGroup().ToString, value, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, bAllUsersSetting:=False, database:=Globals.GlobalSettings.Database)
         End Set
         Get
             If ControlName.Length > 0 Then Me.ControlHash.Add(ControlName, "CheckLastInBatch")
@@ -228,9 +228,9 @@ Partial Public Class UserOptions
         ' Any GroupID that is zero or negative is stored as 0. The next CurrentCheckGroupID read
         ' then falls back to the first group for the account and saves that group.
         If IsNumeric(GroupID) AndAlso GroupID > 0 Then
-            _Registry.SaveSettingDB("CurrentCheckGroup" & BankAccountID, GroupID, clDatabase.Registry.Priority.User, database:=Globals.GlobalSettings.Database, isSharedDirectory:=False)
+            _Registry.SaveSettingDB("CurrentCheckGroup" & BankAccountID, GroupID, clDatabase.Registry.Priority.User, database:=Globals.GlobalSettings.Database)
         Else
-            _Registry.SaveSettingDB("CurrentCheckGroup" & BankAccountID, 0, clDatabase.Registry.Priority.User, database:=Globals.GlobalSettings.Database, isSharedDirectory:=False)
+            _Registry.SaveSettingDB("CurrentCheckGroup" & BankAccountID, 0, clDatabase.Registry.Priority.User, database:=Globals.GlobalSettings.Database)
         End If
 
     End Sub
@@ -304,7 +304,7 @@ Partial Public Class UserOptions
 
     Public Property CheckPrintAddress(Optional ControlName As String = "") As Boolean
         Set(value As Boolean)
-            _Registry.SaveSettingDB("CheckPrintAddress", value, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, database:=Globals.GlobalSettings.Database, isSharedDirectory:=True)
+            _Registry.SaveSettingDB("CheckPrintAddress", value, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, database:=Globals.GlobalSettings.Database)
         End Set
         Get
             If ControlName.Length > 0 Then Me.ControlHash.Add(ControlName, "CheckPrintAddress")
@@ -314,7 +314,7 @@ Partial Public Class UserOptions
 
     Public Property IncludeFundsInInstitution(Optional ControlName As String = "") As Boolean
         Set(value As Boolean)
-            _Registry.SaveSettingDB("IncludeFundsInInstitution", value, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, database:=Globals.GlobalSettings.Database, isSharedDirectory:=True)
+            _Registry.SaveSettingDB("IncludeFundsInInstitution", value, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, database:=Globals.GlobalSettings.Database)
         End Set
         Get
             If ControlName.Length > 0 Then Me.ControlHash.Add(ControlName, "IncludeFundsInInstitution")
@@ -328,7 +328,7 @@ Partial Public Class UserOptions
     ''' </summary>
     Public Property PONumberLast(Optional ControlName As String = "") As Integer
         Set(value As Integer)
-            _Registry.SaveSettingDBSafe("LastPONumber", value.ToString, Me._LastPONumber, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDBSafe("LastPONumber", value.ToString, Me._LastPONumber, Globals.GlobalSettings.Database, True)
         End Set
         Get
             If ControlName.Length > 0 Then Me.ControlHash.Add(ControlName, "LastPONumber")
@@ -341,7 +341,7 @@ Partial Public Class UserOptions
         Set(value As Integer)
             ' _LastRefundTransID is a String. The Integer getter converts it on return, and the
             ' setter passes the last text read.
-            _Registry.SaveSettingDBSafe("ICSRefundTransID", value.ToString, _LastRefundTransID, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDBSafe("ICSRefundTransID", value.ToString, _LastRefundTransID, Globals.GlobalSettings.Database, True)
         End Set
         Get
             If ControlName.Length > 0 Then Me.ControlHash.Add(ControlName, "ICSRefundTransID")
@@ -353,7 +353,7 @@ Partial Public Class UserOptions
     Public Property InvAdjustNumberLast(Optional ControlName As String = "") As Integer
         Set(value As Integer)
             ' Same read-then-write order as PONumberLast, using _LastInvAdjNum.
-            _Registry.SaveSettingDBSafe("LastInvAdjNum", value.ToString, Me._LastInvAdjNum, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDBSafe("LastInvAdjNum", value.ToString, Me._LastInvAdjNum, Globals.GlobalSettings.Database, True)
         End Set
         Get
             If ControlName.Length > 0 Then Me.ControlHash.Add(ControlName, "LastInvAdjNum")
@@ -365,7 +365,7 @@ Partial Public Class UserOptions
     Public Property CustomerInvoiceNumberLast(Optional ControlName As String = "") As Integer
         Set(value As Integer)
             ' Same read-then-write order as PONumberLast, using _LastCustInvcNum.
-            _Registry.SaveSettingDBSafe("LastCustInvcNum", value.ToString, Me._LastCustInvcNum, Globals.GlobalSettings.Database)
+            _Registry.SaveSettingDBSafe("LastCustInvcNum", value.ToString, Me._LastCustInvcNum, Globals.GlobalSettings.Database, True)
         End Set
         Get
             If ControlName.Length > 0 Then Me.ControlHash.Add(ControlName, "LastCustInvcNum")
@@ -376,7 +376,7 @@ Partial Public Class UserOptions
 
     Public Property PrintFullName(Optional ControlName As String = "") As Boolean
         Set(value As Boolean)
-            _Registry.SaveSettingDB("PrintFullName", value, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, database:=Globals.GlobalSettings.Database, isSharedDirectory:=True)
+            _Registry.SaveSettingDB("PrintFullName", value, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, database:=Globals.GlobalSettings.Database)
         End Set
         Get
             If ControlName.Length > 0 Then Me.ControlHash.Add(ControlName, "PrintFullName")
@@ -386,7 +386,7 @@ Partial Public Class UserOptions
 
     Public Property SettlementCommentOverride(Optional ControlName As String = "") As Boolean
         Set(value As Boolean)
-            _Registry.SaveSettingDB("SettlementCommentOverride", value, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, database:=Globals.GlobalSettings.Database, isSharedDirectory:=True)
+            _Registry.SaveSettingDB("SettlementCommentOverride", value, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, database:=Globals.GlobalSettings.Database)
         End Set
         Get
             If ControlName.Length > 0 Then Me.ControlHash.Add(ControlName, "SettlementCommentOverride")
@@ -396,7 +396,7 @@ Partial Public Class UserOptions
 
     Public Property CauseNumberBondPaymentChecks(Optional ControlName As String = "") As Boolean
         Set(value As Boolean)
-            _Registry.SaveSettingDB("CauseNumberBondPaymentChecks", value, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, database:=Globals.GlobalSettings.Database, isSharedDirectory:=True)
+            _Registry.SaveSettingDB("CauseNumberBondPaymentChecks", value, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, database:=Globals.GlobalSettings.Database)
         End Set
         Get
             If ControlName.Length > 0 Then Me.ControlHash.Add(ControlName, "CauseNumberBondPaymentChecks")
@@ -406,7 +406,7 @@ Partial Public Class UserOptions
 
     Public Property EnablePaychecksClosedResidents(Optional ControlName As String = "") As Boolean
         Set(Value As Boolean)
-            _Registry.SaveSettingDB("EnablePaychecksClosedResidents", Value, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, database:=Globals.GlobalSettings.Database, isSharedDirectory:=True)
+            _Registry.SaveSettingDB("EnablePaychecksClosedResidents", Value, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, database:=Globals.GlobalSettings.Database)
         End Set
         Get
             If ControlName.Length > 0 Then Me.ControlHash.Add(ControlName, "EnablePaychecksClosedResidents")
@@ -416,7 +416,7 @@ Partial Public Class UserOptions
 
     Public Property HideTimerExceptions(Optional ControlName As String = "") As Boolean
         Set(value As Boolean)
-            _Registry.SaveSettingDB("HideTimerExceptions", value, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, database:=Globals.GlobalSettings.Database, isSharedDirectory:=True)
+            _Registry.SaveSettingDB("HideTimerExceptions", value, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, database:=Globals.GlobalSettings.Database)
         End Set
         Get
             If ControlName.Length > 0 Then Me.ControlHash.Add(ControlName, "HideTimerExceptions")

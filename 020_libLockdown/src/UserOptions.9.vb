@@ -83,9 +83,9 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("ResidentWristbandIDType", 0, GlobalSettings.Database)
         End Get
         Set(Value As FinancialEntity.ResidentIDTypes)
-            ' Saved through a different SaveSettingDB overload that takes CustomerPriority instead
+            ' Saved at site priority through the priority overload, instead
             ' of the site, station and user IDs the other setters pass.
-            _Registry.SaveSettingDB("ResidentWristbandIDType", Value.ToString("D"), CustomerPriority, GlobalSettings.Database)
+            _Registry.SaveSettingDB("ResidentWristbandIDType", Value.ToString("D"), clDatabase.Registry.Priority.Site, GlobalSettings.Database)
         End Set
     End Property
 

@@ -343,7 +343,7 @@ Public Class Site
             Case LockdownTransfer.ILockdownTransferBackupType.Full
                 strFileName &= "_Full.bak"
                 ThisBackup.FileName = strFileName
-                GlobalSettings.Database.Backup(DBName, strFileName, dbBackupPath)
+                GlobalSettings.Database.Backup(DBName, strFileName, dbBackupPath, BackupPassword)
                 ThisBackup.DBNew()
             Case LockdownTransfer.ILockdownTransferBackupType.Differential
                 strFileName &= "_Diff.bak"
@@ -385,7 +385,7 @@ Public Class Site
 
 
         If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.IsManager) = False Then
-            Throw New Security.SecurityException
+            Throw New libLockdown.SecurityException
         End If
 
         changes.SinceDate = DatePosted
@@ -750,7 +750,7 @@ Public Class SiteOptions
             Dim Password As String
             Password = GlobalSettings.SiteRegistry.GetSettingDB(RegKey.ImpersonPass, "", GlobalSettings.SiteDatabase)
             If Password.Trim.Length > 0 Then
-                Return Encryption.Decrypt(Password)
+                Return Encryption.Decrypt(Password, "")
             Else
                 Return ""
             End If
@@ -804,7 +804,7 @@ Public Class SiteOptions
             Dim Password As String
             Password = GlobalSettings.SiteRegistry.GetSettingDB(RegKey.ProxyPass, "", GlobalSettings.SiteDatabase)
             If Password.Trim.Length > 0 Then
-                Return Encryption.Decrypt(Password)
+                Return Encryption.Decrypt(Password, "")
             Else
                 Return ""
             End If

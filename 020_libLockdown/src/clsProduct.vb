@@ -72,7 +72,7 @@ Public Class ProductPriceList
     ''' <param name="Type">see DBFindEnum</param>
     ''' <param name="Value">depends on Type. see DBFindEnum</param>
     ''' <returns>see DBFindEnum</returns>
-    Public Function DBFind(ByVal Type As DBFindEnum, ByVal Value As Object)
+    Public Function DBFind(ByVal Type As DBFindEnum, Optional ByVal Value As Object = Nothing)
         ' This always clears the list before loading.
         DBFind(True, Type, Value)
     End Function
