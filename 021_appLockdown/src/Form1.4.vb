@@ -24,28 +24,28 @@ Partial Public Class Form1
             _ucVoidTransaction.DisplayACHs = False
             _ucVoidTransaction.DisplayPeriod = ucVoidTransaction.DisplayPeriodEnum.Today
             Select Case Type
-                Case Transaction.TransactionType.Add
+                Case libLockdown.Transaction.TransactionType.Add
                     _ucVoidTransaction.DisplayMoneyReceipts = True
-                Case Transaction.TransactionType.Bill
+                Case libLockdown.Transaction.TransactionType.Bill
                     _ucVoidTransaction.DisplayBills = True
-                Case Transaction.TransactionType.Check
+                Case libLockdown.Transaction.TransactionType.Check
                     _ucVoidTransaction.DisplayChecks = True
-                Case Transaction.TransactionType.CashDisbursement
+                Case libLockdown.Transaction.TransactionType.CashDisbursement
                     _ucVoidTransaction.DisplayCashDisbursements = True
-                Case Transaction.TransactionType.ResidentRelease
+                Case libLockdown.Transaction.TransactionType.ResidentRelease
                     _ucVoidTransaction.DisplayReleases = True
             End Select
-            If Type2 <> Transaction.TransactionType.None Then
+            If Type2 <> libLockdown.Transaction.TransactionType.None Then
                 Select Case Type2
-                    Case Transaction.TransactionType.Add
+                    Case libLockdown.Transaction.TransactionType.Add
                         _ucVoidTransaction.DisplayMoneyReceipts = True
-                    Case Transaction.TransactionType.Bill
+                    Case libLockdown.Transaction.TransactionType.Bill
                         _ucVoidTransaction.DisplayBills = True
-                    Case Transaction.TransactionType.Check
+                    Case libLockdown.Transaction.TransactionType.Check
                         _ucVoidTransaction.DisplayChecks = True
-                    Case Transaction.TransactionType.CashDisbursement
+                    Case libLockdown.Transaction.TransactionType.CashDisbursement
                         _ucVoidTransaction.DisplayCashDisbursements = True
-                    Case Transaction.TransactionType.ResidentRelease
+                    Case libLockdown.Transaction.TransactionType.ResidentRelease
                         _ucVoidTransaction.DisplayReleases = True
                 End Select
             End If

@@ -273,12 +273,12 @@ Partial Public Class Form1
                         Dim findList As New FinancialEntityList
                         ' The start status is saved before printing, so a run that stops partway
                         ' leaves the record marked as started.
-                        reData.PrintingStatus = ResidentEvent.PrintingStatusEnum.PrintingProcessStart
+                        reData.PrintingStatus = ResidentEvent.PrintingStatusEnum.AttemptingToPrint
                         reData.DBUpdate(Nothing)
                         findList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, reData.EntityID)
                         docGuid = RunDebtLetterReport(modPrinting.ViewPrintEnum.Print, findList, False, debtLetterMinDate, newMaxDate, FinancialEntity.DebtLetterTypes.Standard, False, GlobalSettings.UserOptions.AutoCloseDebtLetterPrinterName)
 
-                        reData.PrintingStatus = ResidentEvent.PrintingStatusEnum.PrintingProcessSuccess
+                        reData.PrintingStatus = ResidentEvent.PrintingStatusEnum.Printed
                         reData.PrintedDate = libLockdown.DateNow
                         reData.DocGUID = docGuid
                         reData.DBUpdate(Nothing)

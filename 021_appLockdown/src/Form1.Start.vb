@@ -162,7 +162,7 @@ Partial Public Class Form1
 
             Cursor = Cursors.WaitCursor
             Dim OpenInvoices As New InvoiceList
-            OpenInvoices.DBFind(InvoiceList.DBFindEnum.GetUnfinalizedInvoices, SaleFund.CustomerID, False)
+            OpenInvoices.DBFind(InvoiceList.DBFindEnum.AllNotFinalized, SaleFund.CustomerID, False)
             For Each OpenInvoice As Invoice In OpenInvoices
                 If Not OpenInvoice.IsCollect Then
                     Dim InvoiceTransactions As New TransactionList

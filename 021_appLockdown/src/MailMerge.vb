@@ -66,7 +66,7 @@ Public Class MailMerge
         Set(ByVal Value As libLockdown.Transaction)
             _Transaction = Value
             Dim myTransactionDetails As New libLockdown.TransactionDetailList
-            myTransactionDetails.DBFind(True, libLockdown.TransactionDetailList.DBFindEnum.TransID, _Transaction.TransactionID)
+            myTransactionDetails.DBFind(True, libLockdown.TransactionDetailList.DBFindEnum.ByTransactionID, _Transaction.TransactionID)
             ' A transaction without detail rows is rejected here, so MergeFields can rely on
             ' _Detail.
             If myTransactionDetails.Count = 0 Then Throw New Exception("Could not find detail for transaction " & _Transaction.TransactionID)

@@ -25,7 +25,7 @@ Public Class ReportFunctions
                 ' or none, labels carry no prefix.
                 If libLockdown.Globals.GlobalSettings.BankAccountsAll.Count > 1 Then
                     'Get bank account
-                    BankAcct = libLockdown.Globals.GlobalSettings.BankAccountsAll.Find(libLockdown.BankAccountList.FindEnum.BankAccountID, Account.BankAccountID)
+                    BankAcct = libLockdown.Globals.GlobalSettings.BankAccountsAll.Find(libLockdown.BankAccountList.FindEnum.ByID, Account.BankAccountID)
 
                     ' The label is reset here so a previous account's bank name is not carried
                     ' onto this row.
@@ -44,7 +44,7 @@ Public Class ReportFunctions
                     If Not BankAccounts Is Nothing Then
                         If Account.Balance <> 0 Or _
                             (Resident.PrimaryBankAccountID = Account.BankAccountID) Or _
-                            Not BankAccounts.Find(libLockdown.BankAccountList.FindEnum.BankAccountID, Account.BankAccountID) Is Nothing Then
+                            Not BankAccounts.Find(libLockdown.BankAccountList.FindEnum.ByID, Account.BankAccountID) Is Nothing Then
                             ' FirstTime becomes True once a row is written. Every later row
                             ' starts with a newline in both builders, which keeps label lines
                             ' and value lines paired one to one.
@@ -170,7 +170,7 @@ Public Class ReportFunctions
                 If Not libLockdown.Globals.GlobalSettings.BankAccountsAll Is Nothing Then
                     If libLockdown.Globals.GlobalSettings.BankAccountsAll.Count > 1 Then
                         'Get bank account
-                        BankAcct = libLockdown.Globals.GlobalSettings.BankAccountsAll.Find(libLockdown.BankAccountList.FindEnum.BankAccountID, Account.BankAccountID)
+                        BankAcct = libLockdown.Globals.GlobalSettings.BankAccountsAll.Find(libLockdown.BankAccountList.FindEnum.ByID, Account.BankAccountID)
 
                         If BankAcct Is Nothing Then
                             BankAccountLabel = ""

@@ -182,7 +182,7 @@ Partial Public Class frmAdminOptions
 
         LANDAVELInterface = New ClbItem
         LANDAVELInterface.DisplayText = "Criminal Information"
-        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.CriminalInfo
+        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.CriminalInformation
         Interfaces.Add(LANDAVELInterface)
 
         LANDAVELInterface = New ClbItem
@@ -202,7 +202,7 @@ Partial Public Class frmAdminOptions
 
         LANDAVELInterface = New ClbItem
         LANDAVELInterface.DisplayText = "Prevatek"
-        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.Prevatek
+        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.Prevatech
         Interfaces.Add(LANDAVELInterface)
 
         LANDAVELInterface = New ClbItem
@@ -395,7 +395,7 @@ Partial Public Class frmAdminOptions
 
         LANDAVELInterface = New ClbItem
         LANDAVELInterface.DisplayText = "Lanrerel"
-        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.Lanrerel
+        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.LanrerelInterface
         Interfaces.Add(LANDAVELInterface)
 
         LANDAVELInterface = New ClbItem
@@ -530,7 +530,7 @@ Partial Public Class frmAdminOptions
 
         LANDAVELInterface = New ClbItem
         LANDAVELInterface.DisplayText = "PTS Interface"
-        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.PTSInterface
+        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.PTS
         Interfaces.Add(LANDAVELInterface)
 
         LANDAVELInterface = New ClbItem
@@ -580,12 +580,12 @@ Partial Public Class frmAdminOptions
 
         LANDAVELInterface = New ClbItem
         LANDAVELInterface.DisplayText = "RALSAVIA"
-        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.RALSAVIA
+        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.RALSAVIAInterface
         Interfaces.Add(LANDAVELInterface)
 
         LANDAVELInterface = New ClbItem
         LANDAVELInterface.DisplayText = "ARMMS"
-        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.ARMMS
+        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.ARMMSInterface
         Interfaces.Add(LANDAVELInterface)
 
         LANDAVELInterface = New ClbItem

@@ -58,7 +58,7 @@ Partial Public Class frmAdminOptions
 
         ' The sort by Name must stay in place before the loop. The item positions that
         ' SelectedIndex relies on follow this sorted order.
-        oList.dbfind(RestrictionList.DBFindEnum.AllRestrictions, 0)
+        oList.dbfind(RestrictionList.DBFindEnum.All, 0)
         oList.ActivateFilter("", "Name ASC", DataViewRowState.CurrentRows)
         For Each oRestriction In oList
             ' Counts the restrictions added so far, so it equals each new item's position behind

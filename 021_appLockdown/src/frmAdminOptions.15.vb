@@ -234,7 +234,7 @@ Partial Public Class frmAdminOptions
                 Case TFFileIOBase.Interfaces.SpillmanWS46
                     pnlSpillmanWS46.Visible = True
                     pnlSpillmanWS46.BringToFront()
-                Case TFFileIOBase.Interfaces.WellaTec
+                Case TFFileIOBase.Interfaces.WellaTecInterface
                     pnlWellaTec.Visible = True
                     pnlWellaTec.BringToFront()
                 Case TFFileIOBase.Interfaces.SpillmanWS62Plus

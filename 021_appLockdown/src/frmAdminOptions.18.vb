@@ -169,7 +169,7 @@ Partial Public Class frmAdminOptions
             If MessageBox.Show("Warning: this will clear all pendingcashloads. Make sure any transactions not completed, are entered on the resident accounts.", "Warning!", MessageBoxButtons.OKCancel) = Windows.Forms.DialogResult.OK Then
                 If GetPasswordWithDefaultPrompt().Trim.ToUpper = "WRONGLEVER!" Then
                     Dim PendingCashLoads As New PendingCashLoadList
-                    PendingCashLoads.DBFind(PendingCashLoadList.DBFindEnum.AllNotProcessed, "")
+                    PendingCashLoads.DBFind(PendingCashLoadList.DBFindEnum.Unprocessed, "")
 
                     For Each pcl As PendingCashLoad In PendingCashLoads
                         pcl.Processed = True

@@ -228,7 +228,7 @@ Partial Public Class frmAdminOptions
                     Case libLockdown.TFFileIOBase.Interfaces.PortsmouthOSSI
                         Globals.GlobalSettings.UserOptions.PortsmouthOSSIInterfaceEnabled = setItem
 
-                    Case libLockdown.TFFileIOBase.Interfaces.Synergistic
+                    Case libLockdown.TFFileIOBase.Interfaces.SynergisticSoftware
                         Globals.GlobalSettings.UserOptions.SynergisticInterfaceEnabled = setItem
 
                     Case libLockdown.TFFileIOBase.Interfaces.Prinebex
@@ -255,7 +255,7 @@ Partial Public Class frmAdminOptions
                     Case libLockdown.TFFileIOBase.Interfaces.NorthLasVegas
                         Globals.GlobalSettings.UserOptions.NorthLasVegasInterfacesEnabled = setItem
 
-                    Case libLockdown.TFFileIOBase.Interfaces.Ralvotec
+                    Case libLockdown.TFFileIOBase.Interfaces.RalvotecGCD
                         Globals.GlobalSettings.UserOptions.RalvotecGCDInterfaceEnabled = setItem
 
                     Case libLockdown.TFFileIOBase.Interfaces.InterSLam
@@ -315,7 +315,7 @@ Partial Public Class frmAdminOptions
                     Case libLockdown.TFFileIOBase.Interfaces.DSIEvolutionDirect
                         Globals.GlobalSettings.UserOptions.DSIEvolutionDirectInterfaceEnabled = setItem
 
-                    Case libLockdown.TFFileIOBase.Interfaces.Lanrerel
+                    Case libLockdown.TFFileIOBase.Interfaces.LanrerelInterface
                         Globals.GlobalSettings.UserOptions.LanrerelInterfaceEnabled = setItem
 
                     Case libLockdown.TFFileIOBase.Interfaces.Renovo
@@ -363,7 +363,7 @@ Partial Public Class frmAdminOptions
                     Case libLockdown.TFFileIOBase.Interfaces.LANTEBEX
                         Globals.GlobalSettings.UserOptions.LANTEBEXInterfaceEnabled = setItem
 
-                    Case libLockdown.TFFileIOBase.Interfaces.JalteLinSoftware
+                    Case libLockdown.TFFileIOBase.Interfaces.JalteLin
                         Globals.GlobalSettings.UserOptions.JalteLinSoftwareEnabled = setItem
 
                     Case libLockdown.TFFileIOBase.Interfaces.HDI
@@ -390,7 +390,7 @@ Partial Public Class frmAdminOptions
                     Case libLockdown.TFFileIOBase.Interfaces.Paragon2
                         Globals.GlobalSettings.UserOptions.Paragon2InterfaceEnabled = setItem
 
-                    Case libLockdown.TFFileIOBase.Interfaces.Fenbedex
+                    Case libLockdown.TFFileIOBase.Interfaces.FenbedexGenericInterface
                         Globals.GlobalSettings.UserOptions.FenbedexInterfaceEnabled = setItem
 
                     Case libLockdown.TFFileIOBase.Interfaces.PTS
@@ -420,19 +420,19 @@ Partial Public Class frmAdminOptions
                     Case libLockdown.TFFileIOBase.Interfaces.EvtarixZuercher
                         Globals.GlobalSettings.UserOptions.EvtarixZuercherInterfaceEnabled = setItem
 
-                    Case libLockdown.TFFileIOBase.Interfaces.DaproSyncInterface
+                    Case libLockdown.TFFileIOBase.Interfaces.DaProSync
                         Globals.GlobalSettings.UserOptions.DaproSyncInterfaceEnabled = setItem
 
-                    Case libLockdown.TFFileIOBase.Interfaces.WellaTec
+                    Case libLockdown.TFFileIOBase.Interfaces.WellaTecInterface
                         Globals.GlobalSettings.UserOptions.WellaTecInterfaceEnabled = setItem
 
-                    Case libLockdown.TFFileIOBase.Interfaces.TiburonLANDAVEL
+                    Case libLockdown.TFFileIOBase.Interfaces.TiburonLANDAVELInterface
                         Globals.GlobalSettings.UserOptions.TiburonLANDAVELInterfaceEnabled = setItem
 
                     Case libLockdown.TFFileIOBase.Interfaces.NCICJMS
                         Globals.GlobalSettings.UserOptions.NCICJMSInterfaceEnabled = setItem
 
-                    Case libLockdown.TFFileIOBase.Interfaces.ARMMS
+                    Case libLockdown.TFFileIOBase.Interfaces.ARMMSInterface
                         Globals.GlobalSettings.UserOptions.ARMMSInterfaceEnabled = setItem
 
                     Case libLockdown.TFFileIOBase.Interfaces.ASGDC
@@ -441,16 +441,16 @@ Partial Public Class frmAdminOptions
                     Case libLockdown.TFFileIOBase.Interfaces.LegacyLANDAVEL
                         Globals.GlobalSettings.UserOptions.LegacyLANDAVELInterfaceEnabled = setItem
 
-                    Case libLockdown.TFFileIOBase.Interfaces.WingsInterface
+                    Case libLockdown.TFFileIOBase.Interfaces.Wings
                         Globals.GlobalSettings.UserOptions.WingsInterfaceEnabled = setItem
 
                     Case libLockdown.TFFileIOBase.Interfaces.DRABEVOBulkOMSJMS
                         Globals.GlobalSettings.UserOptions.DRABEVOBulkOMSJMSInterfaceEnabled = setItem
 
-                    Case libLockdown.TFFileIOBase.Interfaces.eForceWebInterface
+                    Case libLockdown.TFFileIOBase.Interfaces.eForceWeb
                         Globals.GlobalSettings.UserOptions.eForceWebInterfaceEnabled = setItem
 
-                    Case libLockdown.TFFileIOBase.Interfaces.BeeCCSInterface
+                    Case libLockdown.TFFileIOBase.Interfaces.BeeCCS
                         Globals.GlobalSettings.UserOptions.BeeCCSInterfaceEnabled = setItem
 
                     Case libLockdown.TFFileIOBase.Interfaces.Tac10

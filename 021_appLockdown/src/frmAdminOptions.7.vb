@@ -69,7 +69,7 @@ Partial Public Class frmAdminOptions
         '   Summit
         dtiItem = New Infragistics.Win.ValueListItem
         dtiItem.DisplayText = TFHttpAccess.SummitFormat
-        dtiItem.DataValue = libLockdown.PendingExport.ExportTypeEnum.Summit
+        dtiItem.DataValue = libLockdown.PendingExport.ExportTypeEnum.SummitPostingExport
         cmbPostingDetailFormat.Items.Add(dtiItem)
         If dtiItem.DataValue = libLockdown.Globals.GlobalSettings.UserOptions.PostingExportFormat Then cmbPostingDetailFormat.SelectedIndex = 0
 
@@ -119,7 +119,7 @@ Partial Public Class frmAdminOptions
         Dim dtiItem As Infragistics.Win.ValueListItem
 
         cmbSites.Items.Clear()
-        tfsSites.DBFind(libLockdown.SiteList.DBFindEnum.AllSites, "0")
+        tfsSites.DBFind(libLockdown.SiteList.DBFindEnum.All, "0")
         ' Sorts by name before the loop fills the combo, so intIndex follows the displayed order.
         tfsSites.ActivateFilter("", "Name ASC", DataViewRowState.CurrentRows)
         For Each tfsSite In tfsSites
@@ -146,7 +146,7 @@ Partial Public Class frmAdminOptions
 
 
         cmbActiveSites.Items.Clear()
-        tfsSites.DBFind(libLockdown.SiteList.DBFindEnum.AllActiveSites, "0")
+        tfsSites.DBFind(libLockdown.SiteList.DBFindEnum.AllActive, "0")
         For Each tfsSite In tfsSites
             dtiItem = New Infragistics.Win.ValueListItem
             ' The site ID in angle brackets tells apart sites with the same name, for example

@@ -243,7 +243,7 @@ Partial Public Class frmAdminOptions
     If accType <> 0 Then
       vAccounts.DBFind(True, AccountList.DBFindEnum.Get_AccountsByAccountTypeID, accType)
     Else
-      vAccounts.DBFind(True, AccountList.DBFindEnum.GetAllAccounts, accType)
+      vAccounts.DBFind(True, AccountList.DBFindEnum.All, accType)
     End If
     Dim i As Integer
     For Each vAccount As Account In vAccounts
@@ -308,10 +308,10 @@ Partial Public Class frmAdminOptions
 
         lvi = New Infragistics.Win.ValueListItem
         lvi.DisplayText = "Default"
-        lvi.DataValue = TFFileIOBase.ReconcileImportFormats.Default
+        lvi.DataValue = TFFileIOBase.ReconcileImportFormats.DefaultFormat
         cmbReconcileImport.Items.Add(lvi)
 
-        If GlobalSettings.UserOptions.CurrentReconciliationImport = TFFileIOBase.ReconcileImportFormats.Default Then
+        If GlobalSettings.UserOptions.CurrentReconciliationImport = TFFileIOBase.ReconcileImportFormats.DefaultFormat Then
             cmbReconcileImport.SelectedIndex = 0
         End If
 

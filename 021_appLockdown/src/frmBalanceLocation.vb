@@ -122,7 +122,7 @@ Partial Public Class frmBalanceLocation
         Dim Row As DataRow
         Dim lstL1 As ValueListItem
         ' Clearing the items means a second fill replaces the list rather than adding duplicates.
-        ds = libLockdown.FinancialEntityList.DBLoadDS(FinancialEntityList.DBLoadEnum.LoadAll, 0, 0, 0)
+        ds = libLockdown.FinancialEntityList.DBLoadDS(FinancialEntityList.DBLoadEnum.Location1, 0, 0, 0)
 
         cmbLocation1.Items.Clear()
         For Each Row In ds.Tables(0).Rows
@@ -141,7 +141,7 @@ Partial Public Class frmBalanceLocation
         Dim lstL2 As ValueListItem
 
         cmbLocation2.Items.Clear()
-        ds = libLockdown.FinancialEntityList.DBLoadDS(FinancialEntityList.DBLoadEnum.loadAllL2, 0, 0, 0)
+        ds = libLockdown.FinancialEntityList.DBLoadDS(FinancialEntityList.DBLoadEnum.Location2, 0, 0, 0)
         For Each Row In ds.Tables(0).Rows
             lstL2 = New ValueListItem
             lstL2.DisplayText = Row("Location2")
@@ -157,7 +157,7 @@ Partial Public Class frmBalanceLocation
         Dim lstL3 As ValueListItem
 
         cmbLocation3.Items.Clear()
-        ds = libLockdown.FinancialEntityList.DBLoadDS(FinancialEntityList.DBLoadEnum.loadAllL3, 0, 0, 0)
+        ds = libLockdown.FinancialEntityList.DBLoadDS(FinancialEntityList.DBLoadEnum.Location3, 0, 0, 0)
         For Each Row In ds.Tables(0).Rows
             lstL3 = New ValueListItem
             lstL3.DisplayText = Row("Location3")
@@ -172,7 +172,7 @@ Partial Public Class frmBalanceLocation
         Dim lstL4 As ValueListItem
 
         cmbLocation4.Items.Clear()
-        ds = libLockdown.FinancialEntityList.DBLoadDS(FinancialEntityList.DBLoadEnum.loadAllL4, 0, 0, 0)
+        ds = libLockdown.FinancialEntityList.DBLoadDS(FinancialEntityList.DBLoadEnum.Location4, 0, 0, 0)
         For Each Row In ds.Tables(0).Rows
             lstL4 = New ValueListItem
             lstL4.DisplayText = Row("Location4")

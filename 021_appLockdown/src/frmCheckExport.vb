@@ -228,7 +228,7 @@ Public Class frmCheckExport
                             Else
                                 MsgBox("Positive Pay Exported to server", , "Positive Pay")
                             End If
-                        Case TFFileIOBase.PositivePayFormats.UwharrieBank
+                        Case TFFileIOBase.PositivePayFormats.Uwharrie
                             Dim PPFUwha As New PositivePayUwharrieBank
                             Dim PayPayChecks As New TransactionList
                             Dim ExportFolder As String = Globals.GlobalSettings.UserOptions.PositivePayExportFolder
@@ -248,7 +248,7 @@ Public Class frmCheckExport
                             Else
                                 MsgBox("Positive Pay Exported to server", , "Positive Pay")
                             End If
-                        Case TFFileIOBase.PositivePayFormats.ServisFirstBank
+                        Case TFFileIOBase.PositivePayFormats.ServisFirst
                             Dim PPFSFB As New PositivePayServisFirst
                             Dim PayPayChecks As New TransactionList
 
@@ -381,7 +381,7 @@ Public Class frmCheckExport
                             Else
                                 MsgBox("National Exchange Positive Pay Exported to Server", , "Positive Pay")
                             End If
-                        Case TFFileIOBase.PositivePayFormats.EnterpriseBank
+                        Case TFFileIOBase.PositivePayFormats.Enterprise
                             Dim PPFEB As New PositivePayEnterprise
                             Dim PayPayChecks As New TransactionList
                             Dim ExportFolder As String = Globals.GlobalSettings.UserOptions.PositivePayExportFolder

@@ -83,17 +83,17 @@ Public Class frmCreditReasons
         vli.DisplayText = ""
         ' Index 0 must stay the None entry, because DisableAll selects it and ValidForSave rejects
         ' it.
-        vli.DataValue = CreditTypes.None
+        vli.DataValue = CreditTypes.Unspecified
         cmbCreditType.Items.Add(vli)
 
         vli = New ValueListItem
         vli.DisplayText = "Normal Credit Only"
-        vli.DataValue = CreditTypes.Normal
+        vli.DataValue = CreditTypes.NormalCredit
         cmbCreditType.Items.Add(vli)
 
         vli = New ValueListItem
         vli.DisplayText = "Mass Credit Only"
-        vli.DataValue = CreditTypes.Mass
+        vli.DataValue = CreditTypes.MassCredit
         cmbCreditType.Items.Add(vli)
 
         vli = New ValueListItem
@@ -103,7 +103,7 @@ Public Class frmCreditReasons
 
         vli = New ValueListItem
         vli.DisplayText = "Normal and Mass Credit"
-        vli.DataValue = CreditTypes.NormalMass
+        vli.DataValue = CreditTypes.NormalAndMassCredit
         cmbCreditType.Items.Add(vli)
 
         vli = New ValueListItem
@@ -277,7 +277,7 @@ Public Class frmCreditReasons
                 chkCreditInventory.Checked = True
 
                 ' New reasons start as active, crediting inventory and Normal credit type.
-                cmbCreditType.Value = CreditTypes.Normal
+                cmbCreditType.Value = CreditTypes.NormalCredit
 
                 EnableForAdd(True)
 
@@ -411,7 +411,7 @@ Public Class frmCreditReasons
         End If
 
         'Credit Reason type
-        If cmbCreditType.SelectedItem.DataValue = CreditTypes.None Then
+        If cmbCreditType.SelectedItem.DataValue = CreditTypes.Unspecified Then
             validated = False
             message = message + "A Credit Type must be selected." & vbCrLf
 

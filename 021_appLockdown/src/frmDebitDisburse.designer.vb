@@ -290,7 +290,7 @@ Partial Class frmDebitDisburse
         FinancialEntity1.DriversLicense = ""
         FinancialEntity1.EMType = ""
         FinancialEntity1.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Resident
-        FinancialEntity1.EthnicCode = libLockdown.FinancialEntity.EthnicGroupEnum.Unknown
+        FinancialEntity1.EthnicCode = libLockdown.FinancialEntity.EthnicGroupEnum.Unspecified
         FinancialEntity1.EthnicCodeInt = 0
         FinancialEntity1.FederalID = ""
         FinancialEntity1.FirstName = ""

@@ -87,7 +87,7 @@ Public Class frmDeductionRuleList
         Dim iFound As DeductionRule
         Dim iPos As Integer
 
-        iFound = ActiveRules.Find(DeductionRuleList.FindEnum.PRIMARYKEY, MovedKey)
+        iFound = ActiveRules.Find(DeductionRuleList.FindEnum.ByDeductionRuleID, MovedKey)
         ' Calls passing Nothing get 0 for all three arguments, so no key matches and renumbering
         ' is skipped; only the re-sort and rebind below run.
         If iFound IsNot Nothing OrElse NewIndex > 0 Then
@@ -138,7 +138,7 @@ Public Class frmDeductionRuleList
                     Dim iActiveRule As DeductionRule = GetRuleFromSelectedRow(gridActiveRules.Selected.Rows(0))
                     If iActiveRule IsNot Nothing Then
                         'Find or create matching inactive rule
-                        iTempList.DBFind1(True, DeductionRuleList.DBFind1Enum.PRIMARYKEY, iActiveRule.DeductionRuleID)
+                        iTempList.DBFind1(True, DeductionRuleList.DBFind1Enum.ByDeductionRuleID, iActiveRule.DeductionRuleID)
                         If iTempList.Count > 0 Then
                             iRule = iTempList.Item(0)
                         Else
@@ -169,7 +169,7 @@ Public Class frmDeductionRuleList
                     Dim iInactiveRule As DeductionRule = GetRuleFromSelectedRow(gridInactiveRules.Selected.Rows(0))
                     If iInactiveRule IsNot Nothing Then
                         'Find or create matching active rule
-                        iTempList.DBFind1(True, DeductionRuleList.DBFind1Enum.PRIMARYKEY, iInactiveRule.DeductionRuleID)
+                        iTempList.DBFind1(True, DeductionRuleList.DBFind1Enum.ByDeductionRuleID, iInactiveRule.DeductionRuleID)
                         If iTempList.Count > 0 Then
                             iRule = iTempList.Item(0)
                         Else
@@ -251,7 +251,7 @@ Public Class frmDeductionRuleList
         If iDialogResult = DialogResult.OK Then
             ' A new rule always lands in the inactive list, loaded by the ID the edit dialog left
             ' on CurrentRule.
-            Dim iWhere As String = InactiveRules.BuildList(DeductionRuleList.BuildListEnum.PRIMARYKEY, Nothing, iForm.CurrentRule.DeductionRuleID)
+            Dim iWhere As String = InactiveRules.BuildList(DeductionRuleList.BuildListEnum.ByDeductionRuleID, Nothing, iForm.CurrentRule.DeductionRuleID)
 
             InactiveRules.DBFind1(True, DeductionRuleList.DBFind1Enum.BYWHERE, iWhere)
             UpdateInactiveRulesGrid()
@@ -340,7 +340,7 @@ Public Class frmDeductionRuleList
         Dim iPriorityIndex As Integer
 
         If gridActiveRules.Selected.Rows.Count > 0 Then
-            Dim iRule As DeductionRule = ActiveRules.Find(DeductionRuleList.FindEnum.PRIMARYKEY, gridActiveRules.Selected.Rows(0).Cells("DeductionRuleID").Value)
+            Dim iRule As DeductionRule = ActiveRules.Find(DeductionRuleList.FindEnum.ByDeductionRuleID, gridActiveRules.Selected.Rows(0).Cells("DeductionRuleID").Value)
             If iRule IsNot Nothing Then
                 ' The ID and priority are captured before the dialog opens, because a No result
                 ' means the rule was deleted.
@@ -354,7 +354,7 @@ Public Class frmDeductionRuleList
                 If iDialogResult = DialogResult.OK Then
                     UpdateActiveRulesGrid(Nothing, Nothing, Nothing)
                 ElseIf iDialogResult = DialogResult.No Then 'user deleted the rule.  remove it from the grid
-                    Dim iWhere As String = ActiveRules.BuildList(DeductionRuleList.BuildListEnum.PRIMARYKEY, iRuleID)
+                    Dim iWhere As String = ActiveRules.BuildList(DeductionRuleList.BuildListEnum.ByDeductionRuleID, iRuleID)
                     ActiveRules.DBFind1(True, DeductionRuleList.DBFind1Enum.BYWHERE, iWhere)
                     ActiveRules.ProcessDeductionRules()
 
@@ -367,7 +367,7 @@ Public Class frmDeductionRuleList
         Dim iRuleID As Integer
 
         If gridInactiveRules.Selected.Rows.Count > 0 Then
-            Dim iRule As DeductionRule = InactiveRules.Find(DeductionRuleList.FindEnum.PRIMARYKEY, gridInactiveRules.Selected.Rows(0).Cells("DeductionRuleID").Value)
+            Dim iRule As DeductionRule = InactiveRules.Find(DeductionRuleList.FindEnum.ByDeductionRuleID, gridInactiveRules.Selected.Rows(0).Cells("DeductionRuleID").Value)
             If iRule IsNot Nothing Then
                 iRuleID = iRule.DeductionRuleID
 
@@ -378,7 +378,7 @@ Public Class frmDeductionRuleList
                 If iDialogResult = DialogResult.OK Then
                     UpdateInactiveRulesGrid()
                 ElseIf iDialogResult = DialogResult.No Then 'user deleted the rule.  remove it from the grid
-                    Dim iWhere As String = InactiveRules.BuildList(DeductionRuleList.BuildListEnum.PRIMARYKEY, iRuleID)
+                    Dim iWhere As String = InactiveRules.BuildList(DeductionRuleList.BuildListEnum.ByDeductionRuleID, iRuleID)
                     InactiveRules.DBFind1(True, DeductionRuleList.DBFind1Enum.BYWHERE, iWhere)
                     UpdateInactiveRulesGrid()
                 End If

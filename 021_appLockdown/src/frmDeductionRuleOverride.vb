@@ -84,7 +84,7 @@ Public Class frmDeductionRuleOverride
 #Region "Events"
     Private Sub gridDeductionRules_InitializeRow(sender As Object, e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs) Handles gridDeductionRules.InitializeRow
         Dim objItem As DeductionRule
-        objItem = _DeductionRules.Find(DeductionRuleList.FindEnum.PrimaryKey, CInt(e.Row.Cells.Item("DeductionRuleID").Value))
+        objItem = _DeductionRules.Find(DeductionRuleList.FindEnum.ByDeductionRuleID, CInt(e.Row.Cells.Item("DeductionRuleID").Value))
 
         ' Red is reapplied every time a row is initialized, so rebinding the grid keeps removed
         ' rules marked.
@@ -103,7 +103,7 @@ Public Class frmDeductionRuleOverride
 
         If gridDeductionRules.Selected.Rows.Count > 0 Then
             ' Only the first selected row is used; the grid allows a single row selection.
-            _SelectedRule = _DeductionRules.Find(DeductionRuleList.FindEnum.PrimaryKey, CInt(gridDeductionRules.Selected.Rows(0).Cells("DeductionRuleID").Value))
+            _SelectedRule = _DeductionRules.Find(DeductionRuleList.FindEnum.ByDeductionRuleID, CInt(gridDeductionRules.Selected.Rows(0).Cells("DeductionRuleID").Value))
 
             If Not _SelectedRule Is Nothing Then
                 Select Case _RuleDisplayMode
@@ -209,7 +209,7 @@ Public Class frmDeductionRuleOverride
     End Sub
     Private Sub cmdRemoveRule_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRemoveRule.Click
         If gridDeductionRules.Selected.Rows.Count > 0 Then
-            _SelectedRule = _DeductionRules.Find(DeductionRuleList.FindEnum.PrimaryKey, CInt(gridDeductionRules.Selected.Rows(0).Cells("DeductionRuleID").Value))
+            _SelectedRule = _DeductionRules.Find(DeductionRuleList.FindEnum.ByDeductionRuleID, CInt(gridDeductionRules.Selected.Rows(0).Cells("DeductionRuleID").Value))
 
             If Not _SelectedRule Is Nothing Then
                 If _SelectedRule.IsRequired = False Then

@@ -63,7 +63,7 @@ Public Class frmEditFundGroups
         Dim items As New List(Of Infragistics.Win.ValueListItem)
 
         Dim list As New libLockdown.FundGroupsList
-        list.DBFind(libLockdown.FundGroupsList.DBFindEnum.All, "")
+        list.DBFind(libLockdown.FundGroupsList.DBFindEnum.All_OrderedByName, "")
         For Each group As libLockdown.FundGroup In list
             items.Add(New Infragistics.Win.ValueListItem(group.FundGroupID, group.Name))
         Next

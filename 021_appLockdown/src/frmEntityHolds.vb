@@ -67,7 +67,7 @@ Public Class frmEntityHolds
     End Sub
 
     Private Sub gridHolds_InitializeRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs) Handles gridHolds.InitializeRow
-        Dim holdTrans As libLockdown.TransactionDetail = _Holds.Details.Find(libLockdown.TransactionDetailList.FindEnum.dbTransID, e.Row.Cells.Item("TransactionID").Value)
+        Dim holdTrans As libLockdown.TransactionDetail = _Holds.Details.Find(libLockdown.TransactionDetailList.FindEnum.ByTransactionID, e.Row.Cells.Item("TransactionID").Value)
         If holdTrans Is Nothing = False Then
             ' A remove date of 1900-01-01 means none, so the Auto Remove cell stays empty.
             If DateTime.Compare(holdTrans.HoldRemoveDate, New Date(1900, 1, 1)) <> 0 Then

@@ -172,9 +172,9 @@ Public Class frmFacilityEdit
         ' Users with AccessAllFacilities get the search with the extra True argument. Everyone
         ' else gets the two-argument search.
         If Globals.GlobalSettings.CurrentUser IsNot Nothing AndAlso Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.AccessAllFacilities) = True Then
-            f.DBFind(FacilityList.DBFindEnum.FindByActive, 0, True)
+            f.DBFind(FacilityList.DBFindEnum.AllActive, 0, True)
         Else
-            f.DBFind(FacilityList.DBFindEnum.FindByActive, 0)
+            f.DBFind(FacilityList.DBFindEnum.AllActive, 0)
         End If
         f.ActivateFilter("", "Name ASC", DataViewRowState.CurrentRows)
         For Each Fund As Facility In f

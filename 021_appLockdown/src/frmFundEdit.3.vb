@@ -44,7 +44,7 @@ Partial Public Class frmFundEdit
         ' list.
         Dim tmpSelectedGroupIndex As Integer = 0
 
-        tmpList.DBFind(libLockdown.FundGroupsList.DBFindEnum.Active, "")
+        tmpList.DBFind(libLockdown.FundGroupsList.DBFindEnum.AllActive_OrderedByName, "")
 
         Dim inactiveGroups As New List(Of libLockdown.FundGroup)
         Me.ddlFundGroup.Items.Clear()

@@ -95,7 +95,7 @@ Public Class frmINVCustomerReceipts
         Dim V As Infragistics.Win.ValueListItem
         Dim iter As Infragistics.Win.ValueListItemEnumerator
         V = New Infragistics.Win.ValueListItem
-        V.DataValue = libLockdown.CustomerDetail.ReceiptSortTypes.Default
+        V.DataValue = libLockdown.CustomerDetail.ReceiptSortTypes.DefaultSort
         V.DisplayText = "Default"
         cmbReceiptSort.Items.Add(V)
         V = New Infragistics.Win.ValueListItem

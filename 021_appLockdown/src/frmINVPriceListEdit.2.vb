@@ -32,7 +32,7 @@ Partial Public Class frmINVPriceListEdit
 
                 ' If no ProductPrice matches, the property assignments below fail, and the Catch
                 ' only beeps.
-                Dim lProductPrice As ProductPrice = ProductPrices.Find(ProductPriceList.FindEnum.pFindProductID, e.Cell.Row.Cells.Item("ProductID").Value)
+                Dim lProductPrice As ProductPrice = ProductPrices.Find(ProductPriceList.FindEnum.ByProductID, e.Cell.Row.Cells.Item("ProductID").Value)
 
                 ' Any failure in a branch, such as a bad cell value, a missing product or a cast
                 ' error, ends here. The change list is then not written back for a product that
@@ -49,7 +49,7 @@ Partial Public Class frmINVPriceListEdit
                         Case "OutOfStock"
                             lProductPrice.OutOfStock = e.Cell.Row.Cells.Item("OutOfStock").Value
 
-                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pOOS)
+                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.OutOfStock)
 
                         Case "ResidentPrice"
 
@@ -254,7 +254,7 @@ Partial Public Class frmINVPriceListEdit
                             ' 0.50 is stored as 50. No other cell depends on it here.
                             lProductPrice.CommissionableAmount = e.Cell.Row.Cells.Item("CommissionAmount").Value * 100
 
-                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pCommissionAmount)
+                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.CommissionableAmount)
 
                             _WarnOnSave = True
 
@@ -334,7 +334,7 @@ Partial Public Class frmINVPriceListEdit
                             ' not recalculated here.
                             lProductPrice.TaxRatePercent = e.Cell.Row.Cells.Item("TaxPercent").Value / 100
 
-                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pTaxPercent)
+                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.TaxRatePercent)
 
                             _WarnOnSave = True
 
@@ -422,7 +422,7 @@ Partial Public Class frmINVPriceListEdit
                         Case "Tax"
                             lProductPrice.IsTaxable = e.Cell.Row.Cells.Item("Tax").Value
 
-                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pTax)
+                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.IsTaxable)
 
                             _WarnOnSave = True
 
@@ -474,12 +474,12 @@ Partial Public Class frmINVPriceListEdit
                             ' branch.
                             e.Cell.Row.Cells.Item("WebTax").Value = e.Cell.Row.Cells.Item("Tax").Value
 
-                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pWebTax)
+                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.WebTaxable)
 
                         Case "Tax2"
                             lProductPrice.IsTaxable2 = e.Cell.Row.Cells.Item("Tax2").Value
 
-                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pTax2)
+                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.IsTaxable2)
 
                             _WarnOnSave = True
 
@@ -534,12 +534,12 @@ Partial Public Class frmINVPriceListEdit
                             ' WebTax2 mirrors Tax2, as WebTax mirrors Tax.
                             e.Cell.Row.Cells.Item("WebTax2").Value = e.Cell.Row.Cells.Item("Tax2").Value
 
-                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pWebTax2)
+                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.WebTaxable2)
 
                         Case "Tax3"
                             lProductPrice.IsTaxable3 = e.Cell.Row.Cells.Item("Tax3").Value
 
-                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pTax3)
+                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.IsTaxable3)
 
                             _WarnOnSave = True
 
@@ -591,12 +591,12 @@ Partial Public Class frmINVPriceListEdit
                             ' WebTax3 mirrors Tax3.
                             e.Cell.Row.Cells.Item("WebTax3").Value = e.Cell.Row.Cells.Item("Tax3").Value
 
-                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pWebTax3)
+                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.WebTaxable3)
 
                         Case "Tax4"
                             lProductPrice.IsTaxable4 = e.Cell.Row.Cells.Item("Tax4").Value
 
-                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pTax4)
+                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.IsTaxable4)
 
                             _WarnOnSave = True
 
@@ -648,33 +648,33 @@ Partial Public Class frmINVPriceListEdit
                             ' WebTax4 mirrors Tax4.
                             e.Cell.Row.Cells.Item("WebTax4").Value = e.Cell.Row.Cells.Item("Tax4").Value
 
-                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pWebTax4)
+                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.WebTaxable4)
 
                         Case "WebTax"
                             lProductPrice.WebTaxable = e.Cell.Row.Cells.Item("WebTax").Value
 
-                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pWebTax)
+                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.WebTaxable)
 
                             _WarnOnSave = True
 
                         Case "WebTax2"
                             lProductPrice.WebTaxable2 = e.Cell.Row.Cells.Item("WebTax2").Value
 
-                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pWebTax2)
+                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.WebTaxable2)
 
                             _WarnOnSave = True
 
                         Case "WebTax3"
                             lProductPrice.WebTaxable3 = e.Cell.Row.Cells.Item("WebTax3").Value
 
-                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pWebTax3)
+                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.WebTaxable3)
 
                             _WarnOnSave = True
 
                         Case "WebTax4"
                             lProductPrice.WebTaxable4 = e.Cell.Row.Cells.Item("WebTax4").Value
 
-                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pWebTax4)
+                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.WebTaxable4)
 
                             _WarnOnSave = True
 

@@ -26,7 +26,7 @@ Partial Public Class frmINVPriceListEdit
 
             If PriceListSelect.ShowDialog() = DialogResult.OK Then
                 Dim SelectedPricelists As New PriceListList()
-                SelectedPricelists.DBFind(PriceListList.DBFindEnum.dbfListOfPricelistIDs, PriceListSelect.SelectedPricelistIDsAsQueryString)
+                SelectedPricelists.DBFind(PriceListList.DBFindEnum.ByIDList, PriceListSelect.SelectedPricelistIDsAsQueryString)
 
                 ' With no selected price lists or no pending changes, nothing is updated, but
                 ' success stays True and the editor closes.

@@ -333,7 +333,7 @@ Partial Public Class frmINVProductEdit
         cmbPropertyGroup.Items.Add(theItem)
 
         Dim thePropGroups As New PropertyGroupList
-        thePropGroups.DBFind(PropertyGroupList.DBFindEnum.IsActive, True)
+        thePropGroups.DBFind(PropertyGroupList.DBFindEnum.AllActive, True)
 
         For Each PG As PropertyGroup In thePropGroups
 

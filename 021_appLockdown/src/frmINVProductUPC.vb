@@ -59,7 +59,7 @@ Public Class frmINVProductUPC
             If result = MsgBoxResult.Yes Then
                 ' The lookup goes by the cell text in ProductUPCs, not the grid copy, so the
                 ' delete reaches the bound list.
-                Dim upc As ProductUPC = Me.ProductUPCs.Find(ProductUPCList.FindEnum.UPCOnlyKey, Me.gridUPCs.Selected.Rows(0).Cells("UPC").Text)
+                Dim upc As ProductUPC = Me.ProductUPCs.Find(ProductUPCList.FindEnum.ByUPC, Me.gridUPCs.Selected.Rows(0).Cells("UPC").Text)
 
                 If upc Is Nothing Then
                     MsgBox("The UPC cannot be found.", MsgBoxStyle.Exclamation)
@@ -85,7 +85,7 @@ Public Class frmINVProductUPC
 
         ' Input that is empty or only spaces, including a cancelled InputBox, adds nothing.
         If upcCode.Trim.Length > 0 Then
-            Dim upc As ProductUPC = Me.ProductUPCs.Find(ProductUPCList.FindEnum.UPCOnlyKey, addITUPC.UPC)
+            Dim upc As ProductUPC = Me.ProductUPCs.Find(ProductUPCList.FindEnum.ByUPC, addITUPC.UPC)
 
             If Not upc Is Nothing Then
                 MsgBox("This UPC already exists for this item.", MsgBoxStyle.Exclamation)
@@ -98,7 +98,7 @@ Public Class frmINVProductUPC
                 If lookup.Count > 0 Then
                     Dim iprod As New ProductList
 
-                    iprod.DBFind(True, ProductList.DBFindEnum.Find_PrimaryKey, lookup(0).ProductID)
+                    iprod.DBFind(True, ProductList.DBFindEnum.ByProductID, lookup(0).ProductID)
 
                     If iprod.Count > 0 Then
                         MsgBox("This UPC is already in use for product " & iprod(0).OrderCode & " " & iprod(0).ShortDescription & "." & vbCrLf & vbCrLf & "The UPC must be removed from the other item before adding it to this item.", MsgBoxStyle.Exclamation)

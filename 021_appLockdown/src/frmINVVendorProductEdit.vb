@@ -178,7 +178,7 @@ Public Class frmINVVendorProductEdit
             If _VendorProduct.IsNew Then
                 oVendorProduct = oVendorProducts.NewVendorProduct
             Else
-                oVendorProducts.DBFind(libLockdown.VendorProductList.DBFindEnum.cp_PK, _VendorProduct.VendorProductID)
+                oVendorProducts.DBFind(libLockdown.VendorProductList.DBFindEnum.ByID, _VendorProduct.VendorProductID)
 
                 If oVendorProducts.Count > 0 Then
                     oVendorProduct = oVendorProducts(0)

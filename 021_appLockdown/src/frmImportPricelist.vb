@@ -40,7 +40,7 @@ Public Class frmImportPricelist
 
     Private Sub frmImportPricelist_Load(sender As Object, e As EventArgs) Handles Me.Load
         Dim Pricelists As New PriceListList
-        Pricelists.DBFind(PriceListList.DBFindEnum.DBFind_AllFields, 0)
+        Pricelists.DBFind(PriceListList.DBFindEnum.All, 0)
         ' Sorting by Name first keeps the combo alphabetical; inactive lists are skipped below.
         Pricelists.ActivateFilter("", "Name ASC", DataViewRowState.CurrentRows)
 

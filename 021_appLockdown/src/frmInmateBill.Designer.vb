@@ -89,7 +89,7 @@ Partial Class frmInmateBill
         FinancialEntity1.DriversLicense = ""
         FinancialEntity1.EMType = ""
         FinancialEntity1.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Visitor
-        FinancialEntity1.EthnicCode = libLockdown.FinancialEntity.EthnicGroupEnum.Unknown
+        FinancialEntity1.EthnicCode = libLockdown.FinancialEntity.EthnicGroupEnum.Unspecified
         FinancialEntity1.EthnicCodeInt = 0
         FinancialEntity1.FederalID = ""
         FinancialEntity1.FirstName = ""
@@ -177,7 +177,7 @@ Partial Class frmInmateBill
         FinancialEntity2.DriversLicense = ""
         FinancialEntity2.EMType = ""
         FinancialEntity2.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Visitor
-        FinancialEntity2.EthnicCode = libLockdown.FinancialEntity.EthnicGroupEnum.Unknown
+        FinancialEntity2.EthnicCode = libLockdown.FinancialEntity.EthnicGroupEnum.Unspecified
         FinancialEntity2.EthnicCodeInt = 0
         FinancialEntity2.FederalID = ""
         FinancialEntity2.FirstName = ""

@@ -162,7 +162,7 @@ Public Class frmInmateBill
 
             If Not RestrictionFund Is Nothing Then
                 Dim text As New RestrictionList
-                text.dbfind(RestrictionList.DBFindEnum.RestrictionID, RestrictionFund.RestrictionID)
+                text.dbfind(RestrictionList.DBFindEnum.ByID, RestrictionFund.RestrictionID)
                 ' The restriction is enforced only while it is active today. An inactive
                 ' restriction lets the bill go through.
                 If text(0).IsActiveToday Then
@@ -343,7 +343,7 @@ Public Class frmInmateBill
 
     Protected Overrides Function ShowFix() As Boolean
         Dim GlobalQQQ As New TFGlobals
-        TFGlobals.MainForm.ShowFixScreen(Transaction.TransactionType.InternalBill)
+        TFGlobals.MainForm.ShowFixScreen(Transaction.TransactionType.Bill)
     End Function
 
     Private Sub frmInmateBill_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -488,7 +488,7 @@ Public Class frmInmateBill
             Dim list As New SavedTransactionList
             ' The bill is reloaded from the database so editing starts from stored values rather
             ' than the cached list item.
-            list.DBFind(SavedTransactionList.DBFindEnum.SavedID, saved.SavedTransactionID)
+            list.DBFind(SavedTransactionList.DBFindEnum.ByID, saved.SavedTransactionID)
             If list.Count > 0 Then
                 Dim savedItem As SavedTransaction = list(0)
                 EditRepeatBill(savedItem)

@@ -96,7 +96,7 @@ Public Class frmJobEdit
                 row.Cells("Pay").Value = MoneyFormat(CLng(row.Cells("PayRateDaily").Value)) + " / d"
             ElseIf row.Cells("PayType").Value = JobPayGrade.PayTypes.Monthly Or row.Cells("PayType").Value = JobPayGrade.PayTypes.PromoteToCOBA Then
                 row.Cells("Pay").Value = MoneyFormat(CLng((row.Cells("PayRateMonthly").Value))) + " / m"
-            ElseIf row.Cells("PayType").Value = JobPayGrade.PayTypes.Hourly Then
+            ElseIf row.Cells("PayType").Value = JobPayGrade.PayTypes.HoursWorked Then
                 row.Cells("Pay").Value = MoneyFormat(CLng(row.Cells("PayRateHourly").Value)) + " / h"
             End If
 
@@ -118,7 +118,7 @@ Public Class frmJobEdit
             cmbFacilities.SelectedItem = cmbFacilities.Items(0)
         End If
 
-        facilities.DBFind(FacilityList.DBFindEnum.AllFacilities, 0)
+        facilities.DBFind(FacilityList.DBFindEnum.All, 0)
 
         For Each f As Facility In facilities
             item = New ValueListItem

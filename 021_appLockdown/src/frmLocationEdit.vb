@@ -51,7 +51,7 @@ Public Class frmLocationEdit
     Private Sub frmLocationEdit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim L As Location
 
-        _Locations.DBFind(True, LocationList.DBFindEnum.enAll, 0)
+        _Locations.DBFind(True, LocationList.DBFindEnum.All, 0)
 
         ' Each pass filters the full list by one type. DeactivateFilter must run before the next
         ' filter.
@@ -94,7 +94,7 @@ Public Class frmLocationEdit
             GlobalSettings.Database.JoinTransaction()
 
             'Remove All Items
-            _Locations.DBFind(True, LocationList.DBFindEnum.enAll, 0)
+            _Locations.DBFind(True, LocationList.DBFindEnum.All, 0)
             ' Counting down means that if an update drops a row from the list, the rows still to
             ' visit keep their positions.
             For I = _Locations.Count - 1 To 0 Step -1

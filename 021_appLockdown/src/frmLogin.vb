@@ -68,7 +68,7 @@ Partial Public Class frmLogin
         Select Case _LoginType
             Case SiteOptions.LogonTypes.ActiveDirectory : SSO_Login()
             Case SiteOptions.LogonTypes.Standard : StandardLogin()
-            Case SiteOptions.LogonTypes.Ldap : LdapLogin()
+            Case SiteOptions.LogonTypes.LDAPAuth : LdapLogin()
         End Select
     End Sub
 
@@ -379,7 +379,7 @@ Partial Public Class frmLogin
                 Me.Close()
 
             Else
-                auth.AuthResponseWeb = UserAuth.WebAuthResponseEnum.Fail
+                auth.AuthResponseWeb = UserAuth.WebAuthResponseEnum.Failure
                 auth.DBUpdate()
                 ' This throw lands in the Catch below, so a rejection also shows the error box and
                 ' exits the process.
@@ -392,7 +392,7 @@ Partial Public Class frmLogin
             ' rejection branch above is left as it is.
             If GlobalSettings.CurrentUserAuth.AuthResponseWeb = libLockdown.UserAuth.WebAuthResponseEnum.Waiting Then
                 Dim auth As libLockdown.UserAuth = GlobalSettings.GetCurrentUserAuthDBSafe
-                auth.AuthResponseWeb = UserAuth.WebAuthResponseEnum.None
+                auth.AuthResponseWeb = UserAuth.WebAuthResponseEnum.NotAttempted
                 auth.DBUpdate()
             End If
             ' Any failure here, including a rejected credential, ends the whole process with exit
@@ -457,14 +457,14 @@ Partial Public Class frmLogin
                 lblInstructions.Visible = False
                 lblStandardLogin.Visible = True
                 _LoginType = SiteOptions.LogonTypes.ActiveDirectory
-            ElseIf GlobalSettings.SiteOptions.LogonType = SiteOptions.LogonTypes.Ldap Then
+            ElseIf GlobalSettings.SiteOptions.LogonType = SiteOptions.LogonTypes.LDAPAuth Then
                 lblStandardLogin.Visible = True
                 txtUsername.Visible = True
                 txtPassword.Visible = True
                 lblUsername.Visible = True
                 lblPassword.Visible = True
                 lblInstructions.Visible = True
-                _LoginType = SiteOptions.LogonTypes.Ldap
+                _LoginType = SiteOptions.LogonTypes.LDAPAuth
             End If
         Else
             ' With no domain configured, the standard login is always used, whatever LogonType

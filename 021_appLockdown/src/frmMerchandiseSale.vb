@@ -28,7 +28,7 @@ Public Class frmMerchandiseSale
 
         veNew = New Infragistics.Win.ValueListItem
         veNew.DisplayText = "Another Resident"
-        veNew.DataValue = libLockdown.FinancialEntity.MerchandiseSaleTypes.SellToResident
+        veNew.DataValue = libLockdown.FinancialEntity.MerchandiseSaleTypes.ResidentSale
         cmbType.Items.Add(veNew)
 
         ' Index 1 is "Another Resident", so this depends on the order of the Add calls above and
@@ -89,7 +89,7 @@ Public Class frmMerchandiseSale
 
         ' Outside sales skip this check because their buyer is filled in from the site funds
         ' further down.
-        If SaleEntity Is Nothing AndAlso cmbType.SelectedItem.DataValue = FinancialEntity.MerchandiseSaleTypes.SellToResident Then
+        If SaleEntity Is Nothing AndAlso cmbType.SelectedItem.DataValue = FinancialEntity.MerchandiseSaleTypes.ResidentSale Then
             MessageBox.Show("You must select the resident buying the merchandise", "Select a Resident")
             Return False
         End If

@@ -96,7 +96,7 @@ Public Class frmOffsiteBackupUploadTester
             ' Items waiting for compression are processed first, then those marked ready for
             ' backup. One Try wraps both passes, so the first failure skips every remaining item
             ' in both.
-            oAutoBackupList.DBFind(True, AutoOffsiteBackupList.DBFindEnum.ByBackupStatus, AutoOffsiteBackup.BackupStatuses.ReadyForCompression)
+            oAutoBackupList.DBFind(True, AutoOffsiteBackupList.DBFindEnum.ByBackupStatus, AutoOffsiteBackup.BackupStatuses.ReadyToCompress)
             For Each oAutoBackup In oAutoBackupList
                 ' The ID is recorded before the call, so the log names the item that failed. It
                 ' stays 0 if the lookup itself fails.
@@ -164,7 +164,7 @@ Public Class frmOffsiteBackupUploadTester
                 Case rbRecoveryFull.Checked
                     nType = clDatabase.RecoveryModelTypes.Full
                 Case rbRecoveryBulk.Checked
-                    nType = clDatabase.RecoveryModelTypes.Bulk
+                    nType = clDatabase.RecoveryModelTypes.BulkLogged
                 Case rbRecoverySimple.Checked
                     nType = clDatabase.RecoveryModelTypes.Simple
                 Case Else

@@ -32,7 +32,7 @@ Public Class frmOptionHistory
         ' only and the rest of the history still loads.
         For Each L In Lists
             Try
-                L.StationName = _Stations.Find(StationList.FindEnum.StationID, L.StationID).Name
+                L.StationName = _Stations.Find(StationList.FindEnum.ByID, L.StationID).Name
             Catch ex As Exception
                 L.StationName = "Error"
                 Globals.GlobalSettings.Log.WriteEntry("Error loading change station : " & ex.ToString)
@@ -47,7 +47,7 @@ Public Class frmOptionHistory
                     Case Registry.Priority.Facility
                         L.PrioritySpecific = Globals.GlobalSettings.Facilities.Find(FacilityList.FindEnum.ByFacilityID, L.ID).Name
                     Case Registry.Priority.Station
-                        L.PrioritySpecific = _Stations.Find(StationList.FindEnum.StationID, L.ID).Name
+                        L.PrioritySpecific = _Stations.Find(StationList.FindEnum.ByID, L.ID).Name
                     Case Registry.Priority.User
                         L.PrioritySpecific = _Users.Find(L.ID).UserName
                     Case Else

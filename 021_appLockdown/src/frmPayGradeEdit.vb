@@ -273,10 +273,10 @@ Public Class frmPayGradeEdit
 
         cnt = cnt + 1
         vli2 = New Infragistics.Win.ValueListItem
-        vli2.DataValue = JobPayGrade.PayTypes.MonthsAssignedOverrideable
+        vli2.DataValue = JobPayGrade.PayTypes.MonthsOverrideable
         vli2.DisplayText = "By Months (Overrideable)"
         Me.cmbPayType.Items.Add(vli2)
-        If Not _JobPayGrade Is Nothing AndAlso _JobPayGrade.PayType = JobPayGrade.PayTypes.MonthsAssignedOverrideable Then
+        If Not _JobPayGrade Is Nothing AndAlso _JobPayGrade.PayType = JobPayGrade.PayTypes.MonthsOverrideable Then
             Me.cmbPayType.SelectedIndex = cnt
         End If
 

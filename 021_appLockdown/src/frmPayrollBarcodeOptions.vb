@@ -62,10 +62,10 @@ Public Class frmPayrollBarcodeOptions
 
         vli = New Infragistics.Win.ValueListItem
         vli.DisplayText = "By Hours Worked"
-        vli.DataValue = JobPayGrade.PayTypes.Hours
+        vli.DataValue = JobPayGrade.PayTypes.HoursWorked
         cmbAssignmentPayType.Items.Add(vli)
 
-        If GlobalSettings.UserOptions.JobAssignmentBarcodePaymentMode("") = JobPayGrade.PayTypes.Hours Then
+        If GlobalSettings.UserOptions.JobAssignmentBarcodePaymentMode("") = JobPayGrade.PayTypes.HoursWorked Then
             cmbAssignmentPayType.SelectedIndex = 2
         End If
 

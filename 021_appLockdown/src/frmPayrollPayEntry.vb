@@ -267,7 +267,7 @@ Public Class frmPayrollPayEntry
             MsgBox("Select a job assignment first.", MsgBoxStyle.Exclamation)
             Exit Sub
         Else
-            JobList.DBFind(True, JobAssignmentsList.DBFindEnum.ByJobAssignmentID, CType(Me.cmbJobAssignments.SelectedItem.DataValue, JobAssignment).JobAssignmentID, Globals.GlobalSettings.CurrentFacility.FacilityID)
+            JobList.DBFind(True, JobAssignmentsList.DBFindEnum.ByID, CType(Me.cmbJobAssignments.SelectedItem.DataValue, JobAssignment).JobAssignmentID, Globals.GlobalSettings.CurrentFacility.FacilityID)
             If JobList.Count > 0 Then
                 j = JobList(0)
             Else
@@ -284,7 +284,7 @@ Public Class frmPayrollPayEntry
 
         ' Only hourly grades recompute UnpaidHoursWorked. Other pay types keep the value j was
         ' loaded with, and that value is copied to assignment below.
-        If pg.PayType = JobPayGrade.PayTypes.Hourly Then
+        If pg.PayType = JobPayGrade.PayTypes.HoursWorked Then
             'the unpaid hours will be calculated based on the overtime hours and the regular hour entry chosen for the month
             If Not WeeklyEntryENabled Then
                 j.UnpaidHoursWorked = Me.nmHours.Value
@@ -412,7 +412,7 @@ Public Class frmPayrollPayEntry
         If Globals.GlobalSettings.UserOptions.PayrollMethod <> Transaction.PayrollType.Unpaid Then
             Me.lblFixedMonthHelp.Visible = False
             Select Case pg.PayType
-                Case JobPayGrade.PayTypes.Hourly
+                Case JobPayGrade.PayTypes.HoursWorked
                     ShowHourlyEntry()
                 Case Else
                     HideHourlyEntry()

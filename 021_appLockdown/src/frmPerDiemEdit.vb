@@ -86,7 +86,7 @@ Public Class frmPerDiemEdit
         End Get
         Set(ByVal value As Integer)
             ' An ID with no match leaves no entry, and UpdateDisplay then starts a new one.
-            _PerDiemEntries.DBFind(True, PerDiemList.DBFindEnum.FindPerDiemID, value)
+            _PerDiemEntries.DBFind(True, PerDiemList.DBFindEnum.ByID, value)
             If _PerDiemEntries.Count > 0 Then
                 _PerDiemEntry = _PerDiemEntries(0)
             Else

@@ -163,7 +163,7 @@ Public Class frmPerDiemEntry
                 Dim c As New PerDiemList()
                 ' The entry is read back by ID so that the open/closed check uses the stored
                 ' record. If no row is found, the grid only reloads.
-                c.DBFind(True, PerDiemList.DBFindEnum.PerDiemID, CInt(gridPerDiem.Selected.Rows(0).Cells("PerDiemID").Value))
+                c.DBFind(True, PerDiemList.DBFindEnum.ByID, CInt(gridPerDiem.Selected.Rows(0).Cells("PerDiemID").Value))
                 If c.Count > 0 Then
                     Dim d = c.Item(0)
                     If d.IsClosed = False Then

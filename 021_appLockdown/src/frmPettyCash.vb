@@ -9,7 +9,7 @@ Public Class frmPettyCash
 
     Private Sub frmPettyCash_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim cdl As New libLockdown.CashDrawerList
-        cdl.DBFind(libLockdown.CashDrawerList.DBFindEnum.DBFind_CashDrawerID, libLockdown.Globals.GlobalSettings.UserOptions.PettyCashDrawerID)
+        cdl.DBFind(libLockdown.CashDrawerList.DBFindEnum.ByID, libLockdown.Globals.GlobalSettings.UserOptions.PettyCashDrawerID)
         ' Without a drawer the form closes at once; InitCheck and the save path both read
         ' _PettyCashDrawer.
         If cdl.Count > 0 Then
@@ -30,7 +30,7 @@ Public Class frmPettyCash
 
     Private Sub InitCheck()
         'control setup
-        UcCheck1.BankAccount = libLockdown.Globals.GlobalSettings.BankAccountsAll.Find(libLockdown.BankAccountList.FindEnum.DBFind_BankAccountID, _PettyCashDrawer.BankAccountID)
+        UcCheck1.BankAccount = libLockdown.Globals.GlobalSettings.BankAccountsAll.Find(libLockdown.BankAccountList.FindEnum.ByID, _PettyCashDrawer.BankAccountID)
         UcCheck1.PrintCheck = libLockdown.Globals.GlobalSettings.UserOptions.CheckPrintDefault Or _
                                 libLockdown.Globals.GlobalSettings.UserOptions.PrintCheckByDefault
 

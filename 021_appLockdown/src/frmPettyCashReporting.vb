@@ -56,7 +56,7 @@ Public Class frmPettyCashReporting
 #Region "Load"
     Private Sub LoadPettyCashDrawers()
         Dim CashDrawerList As New libLockdown.CashDrawerList
-        Call CashDrawerList.DBFind(CashDrawerList.DBFindEnum.PettyCashList, 0)
+        Call CashDrawerList.DBFind(CashDrawerList.DBFindEnum.AllPettyCash, 0)
 
         Dim item As Infragistics.Win.ValueListItem
         Dim index As Integer = 0, SelectedIndex As Integer = 0

@@ -169,7 +169,7 @@ Public Class frmPhoneCardSelection
 
         ' A combo selection takes precedence over a typed card number.
         If cmbPhoneCards.SelectedItem IsNot Nothing Then
-            _TempPropertyList.DBFind(False, ResidentPropertyList.DBFindEnum.ResidentPropertyID, cmbPhoneCards.SelectedItem.DataValue, 0, 0)
+            _TempPropertyList.DBFind(False, ResidentPropertyList.DBFindEnum.ByPropertyID, cmbPhoneCards.SelectedItem.DataValue, 0, 0)
         ElseIf nmPhoneCard.Text <> "" Then
             _TempPropertyList.DBFind(False, ResidentPropertyList.DBFindEnum.ByItemNumber, nmPhoneCard.Text.Trim, 0, 0)
         End If

@@ -281,7 +281,7 @@ Public Class frmPreBookingDisburse
             HideForPreBookingDisburse()
 
             Dim DrawerList As New libLockdown.CashDrawerList
-            DrawerList.DBFind(libLockdown.CashDrawerList.DBFindEnum.CashDrawerID, libLockdown.Globals.GlobalSettings.UserOptions.CashDisbursementDrawerID)
+            DrawerList.DBFind(libLockdown.CashDrawerList.DBFindEnum.ByID, libLockdown.Globals.GlobalSettings.UserOptions.CashDisbursementDrawerID)
             If DrawerList.Count > 0 Then
                 If DrawerList(0).PettyCashDrawer Then
                     Me.txtCashDisburse.Text = Me.txtCashDisburse.Text.Replace("cash drawer", "petty cash drawer")

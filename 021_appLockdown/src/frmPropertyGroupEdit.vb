@@ -111,7 +111,7 @@ Public Class frmPropertyGroupEdit
         End With
         txtItemDescription.Clear()
         ' Reloads active groups so the caller's list reflects the save.
-        _PropertyGroupList.DBFind(PropertyGroupList.DBFindEnum.IsActive, 0)
+        _PropertyGroupList.DBFind(PropertyGroupList.DBFindEnum.AllActive, 0)
         Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 

@@ -358,7 +358,7 @@ Public Class frmPropertyKitItemsEdit
             '********  Get group
             Dim groups As New PropertyGroupList
             ' The group is read fresh each time its settings decide which fields are editable.
-            groups.DBFind(PropertyGroupList.DBFindEnum.PropertyGroupID, Me.cmbPropertyGroup.SelectedItem.DataValue)
+            groups.DBFind(PropertyGroupList.DBFindEnum.ByID, Me.cmbPropertyGroup.SelectedItem.DataValue)
             ' If the lookup returns nothing, both fields stay disabled with quantity 1 and amount
             ' 0.
             If groups.Count > 0 Then

@@ -151,7 +151,7 @@ Public Class frmRepeatBillCombo
                         For Each RestrictionFund In RestrictionFundList
 
 
-                            Restriction.dbfind(True, libLockdown.RestrictionList.DBFindEnum.RestrictionID, RestrictionFund.RestrictionID)
+                            Restriction.dbfind(True, libLockdown.RestrictionList.DBFindEnum.ByID, RestrictionFund.RestrictionID)
                             Restriction.ActivateFilter("IsActive = TRUE", "", DataViewRowState.CurrentRows)
                             If Not Restriction Is Nothing Then
                                 If Restriction.Count > 0 Then

@@ -51,7 +51,7 @@ Public Class frmResidentMerge
             f.dbfind(RestrictionList.DBFindEnum.Description, Globals.GlobalSettings.UserOptions.PrimaryResidentRestriction)
             ' Only residents under the user's primary resident restriction are loaded, so both IDs
             ' must appear in this list for the accounts to count as being in the same facility.
-            residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.EntityName, FinancialEntity.EntityGroupEnum.Resident, Nothing, Nothing, f, clDatabase.SearchParameterGroup.LogicalOperationEnum.[And])
+            residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.EntityName, FinancialEntity.EntityGroupEnum.Resident, Nothing, Nothing, f, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
 
             'If the resident list doesn't include the accounts, then they are in different facilities.
             If residents.Find(_TargetAccount.EntityID) Is Nothing OrElse _
@@ -65,7 +65,7 @@ Public Class frmResidentMerge
                 Dim res As New ResidentPropertyList
                 ' This check runs before the Try, so an account that holds property exits without
                 ' any message beyond this one.
-                res.DBFind(True, ResidentPropertyList.DBFindEnum.ResidentID, _StartAccount.EntityID, 0, 0)
+                res.DBFind(True, ResidentPropertyList.DBFindEnum.ByEntityID, _StartAccount.EntityID, 0, 0)
                 If res.Count > 0 Then
                     MsgBox("The resident " & _StartAccount.DisplayNameID & " currently has property assigned to this account.  You must remove all of their property before continuing.")
                     Exit Sub

@@ -107,7 +107,7 @@ Public Class frmResidentPropertyKits
         Next
 
         objLocations.DeactivateFilter()
-        objLocations.ActivateFilter("Type = " & libLockdown.Location.LocationType.ResidentLocation2)
+        objLocations.ActivateFilter("Type = " & libLockdown.Location.LocationType.Location2)
         For Each objLocation In objLocations
             cmbLoc2.Items.Add(objLocation.Name)
             If Not _Location2 Is Nothing Then
@@ -119,7 +119,7 @@ Public Class frmResidentPropertyKits
         Next
 
         objLocations.DeactivateFilter()
-        objLocations.ActivateFilter("Type = " & libLockdown.Location.LocationType.ResidentLocation3)
+        objLocations.ActivateFilter("Type = " & libLockdown.Location.LocationType.Location3)
         For Each objLocation In objLocations
             cmbLoc3.Items.Add(objLocation.Name)
             If Not _Location3 Is Nothing Then
@@ -137,7 +137,7 @@ Public Class frmResidentPropertyKits
     Private Sub LoadPropertyKitCombo()
         Try
             'load property kits for user
-            _PropertyKits.DBFind(True, libLockdown.PropertyKitList.DBFindEnum.ByUser, libLockdown.Globals.GlobalSettings.CurrentUser.UserID)
+            _PropertyKits.DBFind(True, libLockdown.PropertyKitList.DBFindEnum.AvailableToUser, libLockdown.Globals.GlobalSettings.CurrentUser.UserID)
             _PropertyKits.LoadPropertyKitItems()
 
             Dim objPropKitItemsAvail As New libLockdown.PropertyKitItemList
@@ -199,7 +199,7 @@ Public Class frmResidentPropertyKits
         Dim Room As libLockdown.Location
 
         RoomList.DBFind(True, libLockdown.LocationList.DBFindEnum.All, 0)
-        RoomList.ActivateFilter("Type = " & libLockdown.Location.LocationType.ResidentLocation3)
+        RoomList.ActivateFilter("Type = " & libLockdown.Location.LocationType.Location3)
 
         cmbLoc3.Items.Clear()
         For Each Room In RoomList

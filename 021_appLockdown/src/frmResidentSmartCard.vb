@@ -47,7 +47,7 @@ Public Class frmResidentSmartCard
                         _CardFound = True
                         Dim cm As String = ""
                         Select Case Mode
-                            Case ISmartCard.SmartCardModeEnum.Assignment
+                            Case ISmartCard.SmartCardModeEnum.Assign
                                 cm = " assign the Smart Card to the resident."
                             Case ISmartCard.SmartCardModeEnum.Removal
                                 cm = " release the Smart Card from the resident."
@@ -137,7 +137,7 @@ Public Class frmResidentSmartCard
             Dim scm As String = ""
 
             Select Case Mode
-                Case ISmartCard.SmartCardModeEnum.Assignment
+                Case ISmartCard.SmartCardModeEnum.Assign
                     ' A failed assignment leaves the dialog open, so the user can try again with
                     ' the same card.
                     If Resident.AssignSmartCard(_SmartCard, scm) = True Then

@@ -86,10 +86,10 @@ Public Class frmSavingsTransfer
             cmbSavingsType.Items.Add(item)
         End If
 
-        If GlobalSettings.UserOptions.MedicalSavingsEnabled() OrElse Resident.GetResidentAccountBalance(ResidentBalanceType.ResidentBalanceTypeEnum.MedicalSavings, SavingsBankAccountID) > 0 Then
+        If GlobalSettings.UserOptions.MedicalSavingsEnabled() OrElse Resident.GetResidentAccountBalance(ResidentBalanceType.ResidentBalanceTypeEnum.SavingsMedical, SavingsBankAccountID) > 0 Then
             Dim item As New Infragistics.Win.ValueListItem
             item.DisplayText = "Medical Savings"
-            item.DataValue = ResidentBalanceType.ResidentBalanceTypeEnum.MedicalSavings
+            item.DataValue = ResidentBalanceType.ResidentBalanceTypeEnum.SavingsMedical
             cmbSavingsType.Items.Add(item)
         End If
 
@@ -103,7 +103,7 @@ Public Class frmSavingsTransfer
         ' locked.
         If (cmbSavingsType.SelectedItem.DataValue = ResidentBalanceType.ResidentBalanceTypeEnum.MandatorySavings And Not MandatorySavingsEnabled) OrElse _
                 (cmbSavingsType.SelectedItem.DataValue = ResidentBalanceType.ResidentBalanceTypeEnum.VoluntarySavings And Not GlobalSettings.UserOptions.VoluntarySavingsEnabled) OrElse _
-                (cmbSavingsType.SelectedItem.DataValue = ResidentBalanceType.ResidentBalanceTypeEnum.MedicalSavings And Not GlobalSettings.UserOptions.MedicalSavingsEnabled) Then
+                (cmbSavingsType.SelectedItem.DataValue = ResidentBalanceType.ResidentBalanceTypeEnum.SavingsMedical And Not GlobalSettings.UserOptions.MedicalSavingsEnabled) Then
             cmdTransferType.Enabled = False
             If _TransferToSavings Then
                 cmdTransferType_Click(Nothing, Nothing)

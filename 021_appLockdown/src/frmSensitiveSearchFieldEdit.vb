@@ -184,9 +184,9 @@ Public Class frmSensitiveSearchFieldEdit
                 Return ResEXL
             Case SensitiveSearchFieldEnum.FArrivalDepartureGroup
                 Return MaxFieldLengthLetter
-            Case SensitiveSearchFieldEnum.FSex
+            Case SensitiveSearchFieldEnum.Gender
                 Return MaxFieldLengthLetter
-            Case SensitiveSearchFieldEnum.FSocialSecurityNumber
+            Case SensitiveSearchFieldEnum.SSN
                 Return MaxFieldLengthSSN
             Case SensitiveSearchFieldEnum.FDate_DDMMYYYY, SensitiveSearchFieldEnum.FDate_YYYYMMDD
                 Return MaxFieldLengthDate

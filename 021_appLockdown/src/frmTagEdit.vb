@@ -57,7 +57,7 @@ Public Class frmTagEdit
         Dim item As Infragistics.Win.ValueListItem
         Dim p As New libLockdown.TagList
         Me.cmbTags.Items.Clear()
-        p.DBFind(libLockdown.TagList.DBFindEnum.dbfIsActive, 0)
+        p.DBFind(libLockdown.TagList.DBFindEnum.AllActive, 0)
 
         For Each tagItem As libLockdown.Tag In p
             item = New Infragistics.Win.ValueListItem

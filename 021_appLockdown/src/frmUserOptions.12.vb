@@ -328,7 +328,7 @@ Partial Public Class frmUserOptions
                             Dim pfee As Boolean
                             For Each ct As Transaction In transList
                                 Dim CashDrawer As CashDrawer
-                                CashDrawer = cdl.Find(CashDrawerList.FindEnum.Cash_drawer_id, ct.CashDrawerID)
+                                CashDrawer = cdl.Find(CashDrawerList.FindEnum.ByID, ct.CashDrawerID)
                                 If CashDrawer IsNot Nothing Then
                                     pfee = False
                                     ' A GLTransferOut child going to the drawer's fee fund means

@@ -31,7 +31,7 @@ Partial Public Class frmUserOptions
                 HiAcct = 0
                 HiBal = 0
 
-                Accounts.DBFind(True, libLockdown.AccountList.DBFindEnum.EntityID, iEntity.EntityID)
+                Accounts.DBFind(True, libLockdown.AccountList.DBFindEnum.AllByEntity, iEntity.EntityID)
 
                 For Each Account In Accounts
 

@@ -39,10 +39,10 @@ Partial Public Class frmUserOptions
         ' list and changing it would alter that entry.
         objListItem = New Infragistics.Win.ValueListItem
         objListItem.DisplayText = "Ldap Auth"
-        objListItem.DataValue = SiteOptions.LogonTypes.LDap
+        objListItem.DataValue = SiteOptions.LogonTypes.LDAPAuth
         cmbLoginTypes.Items.Add(objListItem)
 
-        If (Globals.GlobalSettings.SiteOptions.LogonType = SiteOptions.LogonTypes.LDap) Then
+        If (Globals.GlobalSettings.SiteOptions.LogonType = SiteOptions.LogonTypes.LDAPAuth) Then
             cmbLoginTypes.SelectedIndex = 1
         End If
 
@@ -99,7 +99,7 @@ Partial Public Class frmUserOptions
 
         objListItem = New Infragistics.Win.ValueListItem
         objListItem.DisplayText = "Default"
-        objListItem.DataValue = CysaRiaWSInterface.PINExportTypes.Default
+        objListItem.DataValue = CysaRiaWSInterface.PINExportTypes.DefaultPINFormat
         cmbCysariaWSPINExport.Items.Add(objListItem)
 
         objListItem = New Infragistics.Win.ValueListItem
@@ -109,7 +109,7 @@ Partial Public Class frmUserOptions
 
         objListItem = New Infragistics.Win.ValueListItem
         objListItem.DisplayText = "Resident ID + PIN"
-        objListItem.DataValue = CysaRiaWSInterface.PINExportTypes.ResidentIDPlusPIN
+        objListItem.DataValue = CysaRiaWSInterface.PINExportTypes.ResidentIDAndPIN
         cmbCysariaWSPINExport.Items.Add(objListItem)
 
         objListItem = New Infragistics.Win.ValueListItem
@@ -139,13 +139,13 @@ Partial Public Class frmUserOptions
         cmbResidentWristbandIDType.Items.Clear()
 
         ' This Add overload takes the data value first and the display text second.
-        cmbLatticeLockdownID.Items.Add(FinancialEntity.ResidentIDTypes.ResidentID, "ResidentID")
-        cmbResidentWristbandIDType.Items.Add(FinancialEntity.ResidentIDTypes.ResidentID, "ResidentID")
-        If (Globals.GlobalSettings.UserOptions.PhoneLatticeIDType = FinancialEntity.ResidentIDTypes.ResidentID) Then
+        cmbLatticeLockdownID.Items.Add(FinancialEntity.ResidentIDTypes.ResidentIDString, "ResidentID")
+        cmbResidentWristbandIDType.Items.Add(FinancialEntity.ResidentIDTypes.ResidentIDString, "ResidentID")
+        If (Globals.GlobalSettings.UserOptions.PhoneLatticeIDType = FinancialEntity.ResidentIDTypes.ResidentIDString) Then
             cmbLatticeLockdownID.SelectedIndex = 0
         End If
 
-        If (Globals.GlobalSettings.UserOptions.ResidentWristbandIDType = FinancialEntity.ResidentIDTypes.ResidentID) Then
+        If (Globals.GlobalSettings.UserOptions.ResidentWristbandIDType = FinancialEntity.ResidentIDTypes.ResidentIDString) Then
             cmbResidentWristbandIDType.SelectedIndex = 0
         End If
 
@@ -189,13 +189,13 @@ Partial Public Class frmUserOptions
             cmbResidentWristbandIDType.SelectedIndex = 4
         End If
 
-        cmbLatticeLockdownID.Items.Add(FinancialEntity.ResidentIDTypes.SSN, "SSN")
-        cmbResidentWristbandIDType.Items.Add(FinancialEntity.ResidentIDTypes.SSN, "SSN")
-        If (Globals.GlobalSettings.UserOptions.PhoneLatticeIDType = FinancialEntity.ResidentIDTypes.SSN) Then
+        cmbLatticeLockdownID.Items.Add(FinancialEntity.ResidentIDTypes.SocialSecurityID, "SSN")
+        cmbResidentWristbandIDType.Items.Add(FinancialEntity.ResidentIDTypes.SocialSecurityID, "SSN")
+        If (Globals.GlobalSettings.UserOptions.PhoneLatticeIDType = FinancialEntity.ResidentIDTypes.SocialSecurityID) Then
             cmbLatticeLockdownID.SelectedIndex = 5
         End If
 
-        If (Globals.GlobalSettings.UserOptions.ResidentWristbandIDType = FinancialEntity.ResidentIDTypes.SSN) Then
+        If (Globals.GlobalSettings.UserOptions.ResidentWristbandIDType = FinancialEntity.ResidentIDTypes.SocialSecurityID) Then
             cmbResidentWristbandIDType.SelectedIndex = 5
         End If
 

@@ -1017,7 +1017,7 @@ Partial Public Class frmUserOptions
 
                 ' Only active groups are loaded, so a stored phone card group that is no longer
                 ' active matches nothing and leaves the blank or default selection.
-                _PropertyGroups.DBFind(PropertyGroupList.DBFindEnum.ActiveRecords, 0)
+                _PropertyGroups.DBFind(PropertyGroupList.DBFindEnum.AllActive, 0)
 
                 ' The leading empty entry lets "no group" be shown. After each Add, Items.Count -
                 ' 1 is the index of the item just added. The stored group is compared with the

@@ -222,7 +222,7 @@ Partial Public Class frmUserOptions
         'format3:
         rowAdd = New ValueListItem
         rowAdd.DisplayText = "DOE, JOHN"
-        rowAdd.DataValue = UserOptions.ReceiptNameEnum.strNameOnly
+        rowAdd.DataValue = UserOptions.ReceiptNameEnum.NameOnly
         cmbResIDFormat.Items.Add(rowAdd)
         If rowAdd.DataValue = GlobalSettings.UserOptions.ReceiptName Then cmbResIDFormat.SelectedIndex = 3
 

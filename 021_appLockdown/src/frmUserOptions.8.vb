@@ -65,7 +65,7 @@ Partial Public Class frmUserOptions
         If vli.DataValue = Globals.GlobalSettings.UserOptions.INVResidentReceiptFormat Then cmbInventoryReceiptFormat.SelectedIndex = 6
 
         vli = New ValueListItem
-        vli.DataValue = InventoryReceiptFormats.InventoryReceiptTypes.Epson
+        vli.DataValue = InventoryReceiptFormats.InventoryReceiptTypes.EpsonDotMatrix
         vli.DisplayText = InventoryReceiptFormats.DisplayName(CType(vli.DataValue, InventoryReceiptFormats.InventoryReceiptTypes))
         cmbInventoryReceiptFormat.Items.Add(vli)
         ' Only the Epson format shows the printer name and print delay fields. This method never
@@ -137,7 +137,7 @@ Partial Public Class frmUserOptions
         cmbCashDrawers.Items.Clear()
         cmbBondCashDrawer.Items.Clear()
 
-        clist.DBFind(CashDrawerList.DBFindEnum.AllCashDrawers, "0", True)
+        clist.DBFind(CashDrawerList.DBFindEnum.All, "0", True)
         clist.ActivateFilter(, "Name ASC")
         For Each found In clist
             ' Both combos receive the same drawers in the same order, so listcount is a valid
@@ -170,7 +170,7 @@ Partial Public Class frmUserOptions
 
         cmbWorkReleaseCashDrawer.Items.Clear()
 
-        clist.DBFind(CashDrawerList.DBFindEnum.AllCashDrawers, "0", True)
+        clist.DBFind(CashDrawerList.DBFindEnum.All, "0", True)
         clist.ActivateFilter(, "Name ASC")
 
         value = New ValueListItem
@@ -213,7 +213,7 @@ Partial Public Class frmUserOptions
         ' back to it.
         cmbSettlementCashDrawers.SelectedIndex = 0
 
-        clist.DBFind(CashDrawerList.DBFindEnum.AllCashDrawers, "0", True)
+        clist.DBFind(CashDrawerList.DBFindEnum.All, "0", True)
         clist.ActivateFilter(, "Name ASC")
         listcounter = 0
 
@@ -247,7 +247,7 @@ Partial Public Class frmUserOptions
         cmbSettlementSavingsCashDrawers.Items.Add(value)
         cmbSettlementSavingsCashDrawers.SelectedIndex = 0
 
-        clist.DBFind(CashDrawerList.DBFindEnum.AllCashDrawers, "0", True)
+        clist.DBFind(CashDrawerList.DBFindEnum.All, "0", True)
         clist.ActivateFilter(, "Name ASC")
         listcounter = 0
 
@@ -271,7 +271,7 @@ Partial Public Class frmUserOptions
         Dim methodCashDrawer As Long = Globals.GlobalSettings.UserOptions.SavingsCashDrawerID(cmbSavingsCashDrawer.Name)
         cmbSavingsCashDrawer.Items.Clear()
 
-        clist.DBFind(CashDrawerList.DBFindEnum.AllCashDrawers, "0", True)
+        clist.DBFind(CashDrawerList.DBFindEnum.All, "0", True)
         clist.ActivateFilter(, "Name ASC")
 
         For Each found In clist
@@ -303,7 +303,7 @@ Partial Public Class frmUserOptions
         End If
 
         cmbKioskCashDrawer.Items.Clear()
-        clist.DBFind(CashDrawerList.DBFindEnum.AllCashDrawers, "0", True)
+        clist.DBFind(CashDrawerList.DBFindEnum.All, "0", True)
         clist.ActivateFilter(, "Name ASC")
 
         For Each found In clist
@@ -333,7 +333,7 @@ Partial Public Class frmUserOptions
         cmbIndigentRestriction.Items.Clear()
 
         '' get restrictions list
-        rlist.dbfind(RestrictionList.DBFindEnum.AllRestrictions, 0)
+        rlist.dbfind(RestrictionList.DBFindEnum.All, 0)
         ' Each list starts with "None" (value 0) preselected, so a saved ID of 0, or one not
         ' found, keeps "None".
         cmbPrimaryResidentRestriction.Items.Add(0, "None")
@@ -406,15 +406,15 @@ Partial Public Class frmUserOptions
         vli3 = New ValueListItem
 
         vli.DisplayText = "Do not Auto Post"
-        vli.DataValue = UserOptions.AutoOrderPosting.No_Autopost
+        vli.DataValue = libLockdown.UserOptions.AutoOrderPosting.None
         cmbAutoOrderPost.Items.Add(vli)
 
         vli2.DisplayText = "Request Post"
-        vli2.DataValue = UserOptions.AutoOrderPosting.Autopost_Confirm
+        vli2.DataValue = libLockdown.UserOptions.AutoOrderPosting.SemiAuto
         cmbAutoOrderPost.Items.Add(vli2)
 
         vli3.DisplayText = "Automatic Post"
-        vli3.DataValue = UserOptions.AutoOrderPosting.Autopost_NoConf
+        vli3.DataValue = libLockdown.UserOptions.AutoOrderPosting.FullAuto
         cmbAutoOrderPost.Items.Add(vli3)
 
         ' The saved setting is used directly as the index, so the three items above must stay in

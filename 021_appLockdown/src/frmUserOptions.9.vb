@@ -129,7 +129,7 @@ Partial Public Class frmUserOptions
         Dim z As Integer
 
         Dim oRestrictions As New RestrictionList
-        oRestrictions.dbfind(RestrictionList.DBFindEnum.Active, 0)
+        oRestrictions.dbfind(RestrictionList.DBFindEnum.AllActive, 0)
         Dim oEntities As New EntitySetList
         oEntities.DBFind(EntitySetList.DBFindEnum.ByID, "IT DOESNT MATTER WHAT I PUT HERE!!!! YAY!!!")
         Dim oEntityset As EntitySet

@@ -93,7 +93,7 @@ Partial Public Class frmUserOptions
     Private Sub DisplayRestrictions()
         Dim list As New RestrictionList
         Dim items As New List(Of KeyValuePair(Of Object, String))
-        list.dbfind(RestrictionList.DBFindEnum.AllRestrictions, 0)
+        list.dbfind(RestrictionList.DBFindEnum.All, 0)
         list.ActivateFilter("", "Name ASC", DataViewRowState.CurrentRows)
         For Each r As Restriction In list
             items.Add(New KeyValuePair(Of Object, String)(r.RestrictionID, r.Name))

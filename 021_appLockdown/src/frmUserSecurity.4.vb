@@ -67,7 +67,7 @@ Partial Public Class frmUserSecurity
         For i As Integer = 0 To clbGroups.Items.Count - 1
 
             ' The cast works because LoadGroupList adds only User objects.
-            ga = _GroupAssignments.Find(UserGroupAssignmentList.FindEnum.FindByUser, CType(clbGroups.Items.Item(i), User).UserID)
+            ga = _GroupAssignments.Find(UserGroupAssignmentList.FindEnum.ByUserID, CType(clbGroups.Items.Item(i), User).UserID)
 
             If Not ga Is Nothing Then
                 clbGroups.SetItemCheckState(i, CheckState.Checked)

@@ -659,7 +659,7 @@ Public Class frmUsers
                     _CurrentUser = TempUser
                     ' This replaces the shared assignment list with the chosen user's saved
                     ' groups, discarding any unsaved edits.
-                    _GroupAssignments.DBFind(UserGroupAssignmentList.DBFindEnum.ByFromUserID, _CurrentUser.UserID)
+                    _GroupAssignments.DBFind(UserGroupAssignmentList.DBFindEnum.ByUserID, _CurrentUser.UserID)
                     chkUserDefaultDrawer.Checked = False
                     DisplayCashDrawers(True)
                     UpdateDisplay(False)

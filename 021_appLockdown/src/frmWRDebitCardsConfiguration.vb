@@ -419,7 +419,7 @@ Public Class frmWRDebitCardsConfiguration
                     NewPictureBox.Image = picPriorityStationMaster.Image
                 Case clDatabase.Registry.Priority.User
                     NewPictureBox.Image = picPriorityUserMaster.Image
-                Case clDatabase.Registry.Priority.None
+                Case clDatabase.Registry.Priority.NoneAssigned
                     NewPictureBox.Image = picPriorityNoneMaster.Image
             End Select
 

@@ -29,7 +29,7 @@ Public Class frmWorkScheduleEdit
     Public WriteOnly Property WorkScheduleID() As Long
         Set(ByVal Value As Long)
             Dim WorkScheduleList As New WorkSignoutsList
-            WorkScheduleList.DBFind(True, WorkSignoutsList.DBFindEnum.dbfindPrimaryID, Value)
+            WorkScheduleList.DBFind(True, WorkSignoutsList.DBFindEnum.ByWorkSignoutID, Value)
             ' With no match the form stays in add mode.
             If WorkScheduleList.Count > 0 Then
                 _WorkSchedule = WorkScheduleList.Item(0)
@@ -97,7 +97,7 @@ Public Class frmWorkScheduleEdit
         Else
             Dim ISTList As New WorkSignoutsList
             dtEndDate.Text = _dtEnd.ToShortDateString
-            ISTList.DBFind(True, WorkSignoutsList.DBFindEnum.dbfindByResidentEntityID, _Entity.EntityID)
+            ISTList.DBFind(True, WorkSignoutsList.DBFindEnum.ByEntityID, _Entity.EntityID)
             If ISTList.Count > 0 Then
                 Dim EmployerList As New FinancialEntityList
                 ' The resident's last entry prefills the employer and times for a new range.

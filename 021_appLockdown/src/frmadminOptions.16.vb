@@ -387,7 +387,7 @@ Partial Public Class frmAdminOptions
             myFiles = myDir.GetFiles("WVVolSavings*.txt")
             For Each myFileInfo In myFiles
                 myImport.FileName = myFileInfo.FullName
-                myImport.BalanceImport = WVInmateBalanceImport.BalanceType.VoluntarySavings
+                myImport.BalanceImport = WVInmateBalanceImport.BalanceType.VolSavings
                 myImport.Import()
             Next
 

@@ -135,7 +135,7 @@ Module modGeneral
             Grouping = TriState.False
         End If
 
-        If GlobalSettings.UserOptions.NegativeNumberFormat = UserOptions.MoneyFormatEnum.Parens Then
+        If GlobalSettings.UserOptions.NegativeNumberFormat = libLockdown.UserOptions.MoneyFormatEnum.ParenthesizedNegatives Then
             NegativeNumbers = TriState.True
         Else
             NegativeNumbers = TriState.False
@@ -175,7 +175,7 @@ Module modGeneral
             Grouping = TriState.False
         End If
 
-        If GlobalSettings.UserOptions.NegativeNumberFormat = UserOptions.MoneyFormatEnum.Parens Then
+        If GlobalSettings.UserOptions.NegativeNumberFormat = libLockdown.UserOptions.MoneyFormatEnum.ParenthesizedNegatives Then
             NegativeNumbers = TriState.True
         Else
             NegativeNumbers = TriState.False
@@ -202,7 +202,7 @@ Module modGeneral
             Grouping = TriState.False
         End If
 
-        If GlobalSettings.UserOptions.NegativeNumberFormat = UserOptions.MoneyFormatEnum.Parens Then
+        If GlobalSettings.UserOptions.NegativeNumberFormat = libLockdown.UserOptions.MoneyFormatEnum.ParenthesizedNegatives Then
             NegativeNumbers = TriState.True
         Else
             NegativeNumbers = TriState.False
@@ -229,7 +229,7 @@ Module modGeneral
             Grouping = TriState.False
         End If
 
-        If GlobalSettings.UserOptions.NegativeNumberFormat = UserOptions.MoneyFormatEnum.Parens Then
+        If GlobalSettings.UserOptions.NegativeNumberFormat = libLockdown.UserOptions.MoneyFormatEnum.ParenthesizedNegatives Then
             NegativeNumbers = TriState.True
         Else
             NegativeNumbers = TriState.False
@@ -1358,7 +1358,7 @@ Module modGeneral
         Dim HasCashDrawer As Boolean = False
         Dim CashDrawers As New CashDrawerList
 
-        If GlobalSettings.CashDrawer IsNot Nothing Then CashDrawers.DBFind(CashDrawerList.DBFindEnum.FindByCashDrawerID, GlobalSettings.CashDrawer.CashDrawerID)
+        If GlobalSettings.CashDrawer IsNot Nothing Then CashDrawers.DBFind(CashDrawerList.DBFindEnum.ByID, GlobalSettings.CashDrawer.CashDrawerID)
 
         If CashDrawers.Count > 0 Then HasCashDrawer = True
 
@@ -1653,7 +1653,7 @@ Module modGeneral
             GeneratedResidents.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDList, IDList.ToString, 0, 0)
 
             Products = New ProductList
-            Products.DBFind(True, ProductList.DBFindEnum.FindAllActive, 0)
+            Products.DBFind(True, ProductList.DBFindEnum.AllActiveProducts, 0)
 
             Prices = GeneratedResidents(0).GetResidentPrices()
 

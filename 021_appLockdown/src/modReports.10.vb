@@ -45,7 +45,7 @@ Partial Module modReports
         Users.DBFind(UserList.DBFindEnum.AllPlusInternal, 0)
         Dim Prices As New ProductPriceList
         For Each List As PriceList In Lists
-            Prices.DBFind(False, ProductPriceList.DBFindEnum.ListID, List.PriceListID)
+            Prices.DBFind(False, ProductPriceList.DBFindEnum.ByPriceListID, List.PriceListID)
         Next
         Report.Products = Products
         Report.Prices = Prices
@@ -56,14 +56,18 @@ Partial Module modReports
         EmailReport(Report, GlobalSettings.UserOptions.ProductPricingChangeSendTo, "Price List Changes", "Price list changes since " & StartDate.ToShortDateString & " are attached.")
     End Sub
 
-    ''' <summary>Runs a report into a PDF in the temp folder and mails it to the addresses (comma or semicolon separated).</summary>
+    ''' <summary>Runs a report into a PDF in the temp folder and mails it to the addresses; nothing is sent while none is set.</summary>
     Private Sub EmailReport(ByVal Report As GrapeCity.ActiveReports.SectionReport, ByVal SendTo As String, ByVal Subject As String, ByVal Body As String)
         If SendTo Is Nothing OrElse SendTo.Trim.Length = 0 Then Exit Sub
         Dim FileName As String = System.IO.Path.Combine(System.IO.Path.GetTempPath, Subject.Replace(" ", "") & "_" & Date.Now.ToString("yyyyMMddHHmmss") & ".pdf")
         Report.Run()
         Dim Export As New GrapeCity.ActiveReports.Export.Pdf.Section.PdfExport
         Export.Export(Report.Document, FileName)
-        EMail.SendMailTFAttachments(SendTo, Subject, Body, {FileName})
+        Try
+            EMail.SendMailTFAttachments(SendTo, Subject, Body, {FileName})
+        Finally
+            IO.File.Delete(FileName)
+        End Try
     End Sub
 
 #End Region
@@ -286,7 +290,7 @@ Partial Module modReports
         Dim Details As New TransactionDetailList
         If Bridges.Count > 0 Then
             Trips.DBFind(True, TransactionList.DBFindEnum.TransactionsByParentTransactionIDList, Bridges.BuildTransactionIDList)
-            Details.DBFind(Bridges, TransactionDetailList.DBFindListEnum.FindByTransactionID)
+            Details.DBFind(Bridges, TransactionDetailList.DBFindListEnum.ByTransactionID)
         End If
         Dim Report As New rptResDebtTrip With {.Resident = Resident, .TripTransactions = Trips, .BridgeTransactions = Bridges, .TransDetails = Details}
         Report.Transactions = Bills
@@ -403,7 +407,7 @@ Partial Module modReports
         Dim Users As New UserList
         Users.DBFind(UserList.DBFindEnum.AllUsers, 0)
         Dim Accounts As New AccountList
-        Accounts.DBFind(True, AccountList.DBFindEnum.FindByAccountType, AccountList.AccountType.Liability)
+        Accounts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.LIAB_RESIDENT_BALANCES)
         Dim Report As New rptEMSResidentList With {.Users = Users, .Accounts = Accounts, .EMTransactions = MonitoringFees(Residents, False, StartDate, EndDate), .SupervisionTransactions = MonitoringFees(Residents, True, StartDate, EndDate)}
         Report.Residents = Residents
         ShowTitled(Destination, Report, "Electronic Monitoring and Supervision Residents", TransactionSubtitle(StartDate, EndDate) & vbCrLf & "Sorted By " & SortText)
@@ -594,6 +598,626 @@ Partial Module modReports
         EmailReport(Totals, GlobalSettings.UserOptions.CommissaryReportsSendTo, "Commissary Totals", "The commissary totals of the week are attached.")
         EmailReport(Sales, GlobalSettings.UserOptions.CommissaryReportsSendTo, "Commissary Daily Sales", "The commissary daily sales of the week are attached.")
         GlobalSettings.UserOptions.LastCommissaryReports = StartDate.AddDays(7)
+    End Sub
+
+#End Region
+
+#Region "Transactions by category, web orders and check listings"
+
+    Private Function CategorySubTitle(ByVal StartDate As Date, ByVal EndDate As Date, ByVal TypeNames As String, ByVal ShowZeroDollarOpensAndReleases As Boolean) As String
+        Return TransactionSubtitle(StartDate, EndDate) & vbCrLf & TypeNames & If(ShowZeroDollarOpensAndReleases, vbCrLf & "Including $0.00 opens and releases", "")
+    End Function
+
+    Public Sub RunTransactionsByCategoryReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date, ByVal UseBookingID As Boolean, ByVal Data As List(Of TransactionsByCategoryReportData), ByVal TypeNames As String, ByVal ShowZeroDollarOpensAndReleases As Boolean)
+        ShowTitled(Destination, New rptTransactionsByCategory With {.Data = Data, .UseBookingID = UseBookingID}, "Transactions By Category", CategorySubTitle(StartDate, EndDate, TypeNames, ShowZeroDollarOpensAndReleases))
+    End Sub
+
+    Public Sub RunTransactionsByCategoryMergeReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date, ByVal UseBookingID As Boolean, ByVal Data As List(Of TransactionsByCategoryReportData), ByVal TypeNames As String, ByVal ShowZeroDollarOpensAndReleases As Boolean)
+        ShowTitled(Destination, New appRalranex.rptTransactionsByCategoryMerge With {.Data = Data, .UseBookingID = UseBookingID}, "Transactions By Category", CategorySubTitle(StartDate, EndDate, TypeNames, ShowZeroDollarOpensAndReleases))
+    End Sub
+
+    Public Sub RunTransactionsByCategorySummaryReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date, ByVal UseBookingID As Boolean, ByVal Data As List(Of TransactionsByCategoryReportData), ByVal TypeNames As String, ByVal ShowZeroDollarOpensAndReleases As Boolean)
+        ShowTitled(Destination, New rptTransactionsByCategorySummary With {.Data = Data, .UseBookingID = UseBookingID}, "Transactions By Category Summary", CategorySubTitle(StartDate, EndDate, TypeNames, ShowZeroDollarOpensAndReleases))
+    End Sub
+
+    ''' <summary>
+    ''' The web order batches of the customers in the period, the residents of one batch (by its
+    ''' reference) or one resident's orders in it, as the order web service returns them.
+    ''' </summary>
+    Public Sub RunWebOrderBatchesReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Customers As FinancialEntityList, ByVal StartDate As Date, ByVal EndDate As Date, ByVal LockdownRef As String, ByVal ResidentID As String, ByVal ReportType As WebOrderBatchReportsEnum)
+        Dim SiteCodes As New List(Of String)
+        For Each Customer As FinancialEntity In Customers
+            SiteCodes.Add(Customer.GetCustomerDetail().Code)
+        Next
+        Dim Web As LockdownTransactionsWeb.LockdownWeb = GlobalSettings.GetLockdownTransactionWebService()
+        Dim Batches As LockdownTransactionsWeb.wsOrder() = Web.GetCollectOrdersAllCustomers(GlobalSettings.UserOptions.AlvoZaKioskServiceToken, SiteCodes.ToArray, StartDate, EndDate, LockdownRef, ResidentID, GlobalSettings.Site.Name, WSTokenManager.GetServiceAnswerComponents(Of LockdownTransactionsWeb.AnswerComponents)(GetCreds()))
+        If Batches Is Nothing Then Batches = {}
+        Dim Titles As String() = {"Web Order Batches", "Web Order Batch Residents", "Web Order Details"}
+        Dim Report As New rptWeborderDetails With {.ReportType = ReportType}
+        Report.Batches = Batches
+        ShowTitled(Destination, Report, Titles(ReportType), If(ReportType = WebOrderBatchReportsEnum.WebOrderBatches, CustomersTitle(Customers) & "  " & TransactionSubtitle(StartDate, EndDate), "Reference " & LockdownRef & If(ResidentID <> "", "  Resident " & ResidentID, "")))
+    End Sub
+
+    ''' <summary>The checks written in the period from one bank account (0: all), with their payees, by date.</summary>
+    Public Function getCheckListingReportData(ByVal BankAccountID As Integer, ByVal StartDate As Date, ByVal EndDate As Date, ByVal UseBookingID As Boolean, ByVal ForExport As Boolean) As List(Of CheckListingData)
+        Dim Checks As TransactionList = FindTransactions(TransactionList.DBFindEnum.AllChecks, StartDate, EndDate, BankAccountID)
+        Checks.ActivateFilter("", "DatePosted ASC, CheckNumber ASC", DataViewRowState.CurrentRows)
+        Dim Payees As Dictionary(Of Integer, FinancialEntity) = AllPayees()
+        Dim Rows As New List(Of CheckListingData)
+        For Each Check As Transaction In Checks
+            Dim Payee As FinancialEntity = If(Payees.ContainsKey(Check.PrimaryEntityID), Payees(Check.PrimaryEntityID), New FinancialEntity)
+            Rows.Add(New CheckListingData With {.DateTime = Check.DatePosted, .CheckNumber = Check.CheckNumber, .PayTo = Check.PayableTo, .Comment = Check.CommentOrig, .Amount = Check.WriteAmount, .Void = If(Check.IsVoided, "VOID", ""),
+                     .ResidentID = If(UseBookingID, Payee.BookingID, Payee.ResidentIDString), .ResidentLastName = Payee.LastName, .ResidentFirstName = Payee.FirstName, .ResidentMiddleName = Payee.MiddleName})
+        Next
+        Return Rows
+    End Function
+
+    ''' <summary>The checks voided in the period from one bank account (0: all), with who voided them and why.</summary>
+    Public Function getVoidCheckListingReportData(ByVal BankAccountID As Integer, ByVal StartDate As Date, ByVal EndDate As Date, ByVal UseBookingID As Boolean, ByVal ForExport As Boolean) As List(Of VoidCheckListingData)
+        Dim Checks As TransactionList = FindTransactions(TransactionList.DBFindEnum.VoidedChecksByVoidDate, StartDate, EndDate, BankAccountID)
+        Dim Users As New UserList
+        Users.DBFind(UserList.DBFindEnum.AllPlusInternal, 0)
+        Checks.ActivateFilter("", "DateVoided ASC, CheckNumber ASC", DataViewRowState.CurrentRows)
+        Dim Payees As Dictionary(Of Integer, FinancialEntity) = AllPayees()
+        Dim Rows As New List(Of VoidCheckListingData)
+        For Each Check As Transaction In Checks
+            Dim Payee As FinancialEntity = If(Payees.ContainsKey(Check.PrimaryEntityID), Payees(Check.PrimaryEntityID), New FinancialEntity)
+            Dim Voids As New TransactionList
+            Voids.DBFind(True, TransactionList.DBFindEnum.VoidsForTransaction, Check.TransactionID)
+            Dim VoidedBy As User = If(Voids.Count > 0, Users.Find(Voids(0).UserID), Nothing)
+            Rows.Add(New VoidCheckListingData With {.DateTime = Check.DatePosted, .CheckNumber = Check.CheckNumber, .PayTo = Check.PayableTo, .Comment = Check.CommentOrig, .Amount = Check.WriteAmount,
+                     .ResidentID = If(UseBookingID, Payee.BookingID, Payee.ResidentIDString), .VoidedDateTime = Check.DateVoided,
+                     .VoidedBy = If(VoidedBy Is Nothing, "", VoidedBy.UserName), .VoidComment = If(Voids.Count > 0, Voids(0).CommentOrig, "")})
+        Next
+        Return Rows
+    End Function
+
+    ''' <summary>Every account by ID, to name the payees of checks.</summary>
+    Private Function AllPayees() As Dictionary(Of Integer, FinancialEntity)
+        Dim Payees As New FinancialEntityList
+        Payees.DBFind(True, FinancialEntityList.DBFindEnum.All, 0)
+        Dim ByID As New Dictionary(Of Integer, FinancialEntity)
+        For Each Payee As FinancialEntity In Payees
+            ByID(Payee.EntityID) = Payee
+        Next
+        Return ByID
+    End Function
+
+#End Region
+
+#Region "Tag sweeps and invoice receipts"
+
+    ''' <summary>
+    ''' A tag remittance check with what it paid: each resident's tagged debts (scheduled ones and
+    ''' their bills) and the payments the check remitted on them.
+    ''' </summary>
+    Public Sub RunTagSweepReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal CheckTransactionID As Long)
+        Dim Check As Transaction = OneTransaction(CheckTransactionID)
+        If Check Is Nothing Then Exit Sub
+        Dim Payments As New TransactionList
+        Payments.DBFind(True, TransactionList.DBFindEnum.AutoTransByRemittedID, CheckTransactionID)
+        Dim ExtraPayments As New TransactionList
+        ExtraPayments.DBFind(True, TransactionList.DBFindEnum.NonAutoTransByRemittedID, CheckTransactionID)
+        Dim Report As New rptTagSweep With {.CheckTrans = Check}
+        LoadTagSweep(Report, Payments, ExtraPayments)
+        ShowTitled(Destination, Report, "Tag Sweep", "Check " & Check.CheckNumber & "  " & Check.DatePosted.ToShortDateString)
+    End Sub
+
+    ''' <summary>
+    ''' The bills the payments paid, the scheduled debts of those bills and the residents that owe
+    ''' them, into a tag sweep report (remitted or not).
+    ''' </summary>
+    Private Sub LoadTagSweep(ByVal Report As Object, ByVal Payments As TransactionList, ByVal ExtraPayments As TransactionList)
+        Dim Bills As New TransactionList
+        Dim ExtraBills As New TransactionList
+        If Payments.Count > 0 Then Bills.DBFind(True, TransactionList.DBFindEnum.TransactionIDInList, Payments.BuildOrigTransactionIDList)
+        If ExtraPayments.Count > 0 Then ExtraBills.DBFind(True, TransactionList.DBFindEnum.TransactionIDInList, ExtraPayments.BuildOrigTransactionIDList)
+        Dim Scheduled As New AutoTransactionList
+        Dim IDs As New List(Of String)
+        For Each Bill As Transaction In Bills
+            If Not IDs.Contains(CStr(Bill.AutoTransactionID)) Then IDs.Add(CStr(Bill.AutoTransactionID))
+        Next
+        If IDs.Count > 0 Then Scheduled.DBFind(AutoTransactionList.DBFindEnum.ByIDList, "(" & String.Join(",", IDs) & ")")
+        Dim EntityIDs As New List(Of String)
+        For Each Item As Transaction In Bills
+            If Not EntityIDs.Contains(CStr(Item.PrimaryEntityID)) Then EntityIDs.Add(CStr(Item.PrimaryEntityID))
+        Next
+        For Each Item As Transaction In ExtraBills
+            If Not EntityIDs.Contains(CStr(Item.PrimaryEntityID)) Then EntityIDs.Add(CStr(Item.PrimaryEntityID))
+        Next
+        Dim Residents As New FinancialEntityList
+        If EntityIDs.Count > 0 Then Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, String.Join(",", EntityIDs))
+        Report.Bills = Bills
+        Report.BillPayments = Payments
+        Report.ExtraBills = ExtraBills
+        Report.ExtraBillPayments = ExtraPayments
+        Report.AutoTransactions = Scheduled
+        Report.Residents = Residents
+    End Sub
+
+    ''' <summary>
+    ''' The tagged payments of a fund not yet remitted, of the tags in TagFilter ("(-1,12,40)"),
+    ''' as of the date: Payments holds the tagged transactions the tag sweep screen shows.
+    ''' </summary>
+    Public Sub RunUnRemittedTagSweepReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Fund As FinancialEntity, ByVal TagFilter As String, ByVal Payments As TransactionList, ByVal AsOf As Date)
+        Dim Tags As New TagList
+        Tags.DBFind(TagList.DBFindEnum.InList, TagFilter)
+        Dim Scheduled As New TransactionList
+        Dim Extra As New TransactionList
+        Payments.CopyInto(Scheduled.BaseDataset, "AutoTransactionID > 0", DataViewRowState.CurrentRows)
+        Payments.CopyInto(Extra.BaseDataset, "AutoTransactionID = 0", DataViewRowState.CurrentRows)
+        Dim Report As New rptUnRemittedTagSweep
+        LoadTagSweep(Report, Scheduled, Extra)
+        Dim ResidentsByTag As New Dictionary(Of Integer, List(Of String))
+        For Each Payment As Transaction In Payments
+            If Not ResidentsByTag.ContainsKey(Payment.Tag) Then ResidentsByTag(Payment.Tag) = New List(Of String)
+            If Not ResidentsByTag(Payment.Tag).Contains(CStr(Payment.PrimaryEntityID)) Then ResidentsByTag(Payment.Tag).Add(CStr(Payment.PrimaryEntityID))
+        Next
+        Dim TagsToResidents As New Hashtable
+        For Each TagID As Integer In ResidentsByTag.Keys
+            TagsToResidents(TagID) = "(" & String.Join(",", ResidentsByTag(TagID)) & ")"
+        Next
+        Report.TagsToResidents = TagsToResidents
+        Report.Tags = Tags
+        ShowTitled(Destination, Report, Fund.DisplayName & " Unremitted Tag Collections", "As of " & AsOf.ToShortDateString)
+    End Sub
+
+    ''' <summary>
+    ''' The receipts of an invoice's residents in the receipt format the options choose, sorted by
+    ''' ID, name or housing.
+    ''' </summary>
+    Public Sub RunPrintInvoiceReceipts(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Sort As SortOrder, ByVal Invoice As Invoice, ByVal Residents As FinancialEntityList, ByVal Details As InvoiceDetailList, Optional ByVal ShowPrintDialog As Boolean = False)
+        Residents.ActivateFilter("", {"SSNPrefix ASC, SSN ASC", "LastName ASC, FirstName ASC", "Location1 ASC, Location2 ASC, Location3 ASC, Location4 ASC, LastName ASC"}(Sort), DataViewRowState.CurrentRows)
+        Dim Report As Object
+        Select Case GlobalSettings.UserOptions.INVResidentReceiptFormat
+            Case InventoryReceiptFormats.InventoryReceiptTypes.Thermal80MM : Report = New rptINVResReceiptTherm
+            Case InventoryReceiptFormats.InventoryReceiptTypes.Mobile55MM : Report = New rptINVResReceipt55MM With {.Sort = Sort}
+            Case Else : Report = New rptINVResidentReceipt With {.Sort = Sort}
+        End Select
+        Report.Invoice = Invoice
+        Report.InvoiceDetails = Details
+        Report.Residents = Residents
+        Report.Document.Name = "Invoice Receipts " & Invoice.InvoiceID
+        ShowReport(Destination, CType(Report, GrapeCity.ActiveReports.SectionReport), ShowPrintDialog, False)
+    End Sub
+
+    ''' <summary>The receipts of the latest offsite order.</summary>
+    Public Sub RunPrintOffsiteInvoiceReceipts(ByVal Destination As modPrinting.ViewPrintEnum)
+        Dim Invoices As New InvoiceList
+        Invoices.DBFind(InvoiceList.DBFindEnum.LatestOrder)
+        If Invoices.Count = 0 Then Exit Sub
+        Dim Details As New InvoiceDetailList
+        Details.DBFind(True, InvoiceDetailList.DBFindEnum.ByInvoiceID, Invoices(0).InvoiceID)
+        Dim Residents As New FinancialEntityList
+        If Details.Count > 0 Then Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, Details.BuildInvoiceOrderEntityIDList)
+        RunPrintInvoiceReceipts(Destination, SortOrder.ByHousing, Invoices(0), Residents, Details)
+    End Sub
+
+#End Region
+
+#Region "Visits, payroll, work release and property"
+
+    ''' <summary>The removed visits of one inmate, or (Inmate Nothing) of the whole facility, in the period.</summary>
+    Private Sub RunRemovedInmateVisits(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Inmate As FinancialEntity, ByVal StartDate As Date, ByVal EndDate As Date)
+        Dim Service = GlobalSettings.GetVisitationLogService
+        Dim Credentials = WSTokenManager.GetServiceAnswerComponents(Of libLockdown.VisitationLogService.AnswerComponents)(GetCreds)
+        Dim Visits As VisitationLogService.RemoteEntityVisit()
+        If Inmate Is Nothing Then
+            Visits = Service.GetRemovedInmateVisitsByFacility(GlobalSettings.UserOptions.VisitationLogToken(""), GlobalSettings.UserOptions.CreditCardSiteCode(""), StartDate, EndDate, Credentials)
+        Else
+            Visits = Service.GetRemovedInmateVisitsByInmateGUID(GlobalSettings.UserOptions.VisitationLogToken(""), GlobalSettings.UserOptions.CreditCardSiteCode(""), Inmate.GUIDRef, StartDate, EndDate, Credentials)
+        End If
+        If Visits Is Nothing Then
+            MsgBox("Error contacting the remote server. Check your Internet connection and try again. If the problem persists, contact technical support", MsgBoxStyle.Exclamation)
+        ElseIf Visits.Length = 0 Then
+            MsgBox("Could not find any removed visits for the selected date range.", MsgBoxStyle.OkOnly, "No Visits")
+        Else
+            Dim Users As New UserList
+            Users.DBFind(UserList.DBFindEnum.AllUsers, 0)
+            Dim Residents As New FinancialEntityList
+            If Inmate Is Nothing Then
+                Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident)
+            Else
+                Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Inmate.EntityID)
+            End If
+            Dim Report As New rptAllInmateVisits With {.Visits = New VisitationLogService.RemoteVisits() {}, .InmateVisits = Visits, .Users = Users, .Residents = Residents}
+            ShowTitled(Destination, Report, "Removed Inmate Visits", If(Inmate Is Nothing, "", Inmate.DisplayNameID & vbCrLf) & "From " & StartDate & " to " & EndDate)
+        End If
+    End Sub
+
+    Public Sub RunRemovedInmateVisitsReportByInmate(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Inmate As FinancialEntity, ByVal StartDate As Date, ByVal EndDate As Date)
+        RunRemovedInmateVisits(Destination, Inmate, StartDate, EndDate)
+    End Sub
+
+    Public Sub RunRemovedInmateVisitsReportByFacility(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date)
+        RunRemovedInmateVisits(Destination, Nothing, StartDate, EndDate)
+    End Sub
+
+    ''' <summary>The pay stubs of the payroll paychecks given.</summary>
+    Public Sub RunPayStubReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Paychecks As TransactionList)
+        ShowTitled(Destination, New rptInmatePayrollDetails With {.Transactions = Paychecks}, "Pay Stubs", "Printed: " & Date.Today.ToLongDateString)
+    End Sub
+
+    ''' <summary>The pay stubs of every payroll paycheck in the period, by resident or by housing.</summary>
+    Public Sub RunPayStubReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date, ByVal ByHousing As Boolean)
+        Dim Paychecks As New TransactionList
+        Paychecks.DBFind(True, TransactionList.DBFindEnum.BillsByBillType, Transaction.BillTypeEnum.ResidentPayroll)
+        Paychecks.ActivateFilter("IsVoided = 0 AND DatePosted >= '" & StartDate & "' AND DatePosted <= '" & EndDate & "'", If(ByHousing, "SecEntityLoc1 ASC, SecEntityLoc2 ASC, SecEntityLoc3 ASC, SecEntityLoc4 ASC, DatePosted ASC", "PrimaryEntityID ASC, DatePosted ASC"), DataViewRowState.CurrentRows)
+        ShowTitled(Destination, New rptInmatePayrollDetails With {.Transactions = Paychecks}, If(ByHousing, "Pay Stubs By Housing", "Pay Stubs"), TransactionSubtitle(StartDate, EndDate))
+    End Sub
+
+    ''' <summary>The work assignments of the facility not paid for the period.</summary>
+    Public Sub RunUnpaidPayStubs(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date)
+        Dim Assignments As New JobAssignmentsList
+        Assignments.DBFind(True, JobAssignmentsList.DBFindEnum.AllUnpaidByFacilityID, 0, GlobalSettings.CurrentFacility.FacilityID, StartDate, EndDate)
+        RunUnpaidPayrollReport(Destination, Assignments, "Unpaid Pay Stubs", StartDate, EndDate)
+    End Sub
+
+    ''' <summary>The work sign-outs not yet paid (no pay bill yet), of one resident (ResidentID) or all, and of one employer or all, in the period.</summary>
+    Public Sub RunUnpaidWorkSignoutsReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date, ByVal ResidentID As Object, ByVal EmployerID As Object, ByVal SubTitle As String)
+        Dim Signouts As New WorkSignoutsList
+        If ResidentID Is Nothing Then
+            Signouts.DBFind(True, WorkSignoutsList.DBFindEnum.All, 0)
+        Else
+            Signouts.DBFind(True, WorkSignoutsList.DBFindEnum.ByEntityIDUnpaid, ResidentID)
+        End If
+        Signouts.ActivateFilter("BillTransactionID = 0 AND DateOut >= '" & StartDate & "' AND DateOut <= '" & EndDate & "'" & If(EmployerID Is Nothing, "", " AND EmployerEntityID = " & CInt(EmployerID)), "DateOut ASC", DataViewRowState.CurrentRows)
+        ShowTitled(Destination, New rptUnpaidWorkReleases With {.WorkSignouts = Signouts}, "Unpaid Work Sign-outs", (SubTitle & vbCrLf & TransactionSubtitle(StartDate, EndDate)).Trim)
+    End Sub
+
+    ''' <summary>The work release pay received in the period, of one resident (ResidentID) or all.</summary>
+    Public Sub RunSimpleWorkReleasePayReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date, ByVal ResidentID As Object, ByVal Employer As Object)
+        Dim Payments As New TransactionList
+        Payments.DBFind(True, TransactionList.DBFindEnum.BillsByBillType, Transaction.BillTypeEnum.ResidentPay)
+        Payments.ActivateFilter("IsVoided = 0 AND DatePosted >= '" & StartDate & "' AND DatePosted <= '" & EndDate & "'" & If(ResidentID Is Nothing, "", " AND PrimaryEntityID = " & CInt(ResidentID)), "DatePosted ASC", DataViewRowState.CurrentRows)
+        ShowTitled(Destination, New rptSimpleWorkReleasePay With {.WRPayments = Payments}, "Work Release Pay", TransactionSubtitle(StartDate, EndDate))
+    End Sub
+
+    ''' <summary>One resident's work sign-outs in the period.</summary>
+    Public Sub RunSingleWorkSignoutReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Resident As FinancialEntity, ByVal StartDate As Date, ByVal EndDate As Date)
+        Dim Signouts As New WorkSignoutsList
+        Signouts.DBFind(True, WorkSignoutsList.DBFindEnum.ByEntityID, Resident.EntityID)
+        Signouts.ActivateFilter("DateOut >= '" & StartDate & "' AND DateOut <= '" & EndDate & "'", "DateOut ASC", DataViewRowState.CurrentRows)
+        Dim Report As New rptWorkSignouts With {.TotalHoursVisible = True}
+        Report.Signouts = Signouts
+        ShowTitled(Destination, Report, "Work Sign-outs", Resident.DisplayNameID & vbCrLf & TransactionSubtitle(StartDate, EndDate))
+    End Sub
+
+    ''' <summary>The deposits and disbursements of a resident's pre-booking credit.</summary>
+    Public Sub RunPreBookingDetailsReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal PreBooking As Transaction, ByVal Resident As FinancialEntity)
+        Dim Transactions As New TransactionList
+        Transactions.DBFind(True, TransactionList.DBFindEnum.ReceiptsByPreBookingID, PreBooking.TransactionID)
+        Transactions.DBFind(False, TransactionList.DBFindEnum.DisbursementsByPreBookingID, PreBooking.TransactionID)
+        ShowTitled(Destination, New rptPreBookingTransactions With {.Transactions = Transactions}, "Pre-Booking Details", Resident.DisplayNameID)
+    End Sub
+
+    ''' <summary>The credit card deposit agreement of a resident for the amount and fee, marked void where it was voided.</summary>
+    Public Sub RunCreditAgreementReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Resident As FinancialEntity, ByVal Amount As Integer, ByVal Fee As Integer, ByVal IsVoid As Boolean, ByVal UserName As String, ByVal Address As String)
+        Dim Report As New rptCreditAgree With {.ResidentName = Resident.DisplayName, .ResidentEntityID = Resident.EntityID, .DepositAmount = Amount, .FeeAmount = Fee, .IsVoid = IsVoid, .Address = Address,
+                                               .UserName = If(UserName = "", GlobalSettings.CurrentUser.UserName, UserName), .ShowPreFilledFields = True}
+        ShowTitled(Destination, Report, "Credit Card Agreement", "")
+    End Sub
+
+    Public Sub RunCreditAgreementReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Resident As FinancialEntity, ByVal Amount As Integer, ByVal Fee As Integer, ByVal UserName As String, ByVal Address As String)
+        RunCreditAgreementReport(Destination, Resident, Amount, Fee, False, UserName, Address)
+    End Sub
+
+    ''' <summary>The certificate of a resident's account over the months before the end date.</summary>
+    Public Sub RunOfficialCertificateOfPrisonerAccount(ByVal Destination As modPrinting.ViewPrintEnum, Optional ByVal Residents As FinancialEntityList = Nothing, Optional ByVal Resident As FinancialEntity = Nothing, Optional ByVal EndDate As Date = Nothing, Optional ByVal Months As Integer = 6)
+        Dim Report As New rptCertificateOfPrisonerAccount With {.EndDate = EndDate, .Duration = Months, .StartDate = EndDate.AddMonths(-Months)}
+        Report.Entities = ResidentsOf(Resident, Residents)
+        ShowTitled(Destination, Report, "Official Certificate of Prisoner Account", "")
+    End Sub
+
+    ''' <summary>The PPS collection spreadsheet of the residents, their balances and whether each was released before.</summary>
+    Public Sub RunPPSCollection(ByVal FileName As String, ByVal Residents As ArrayList, ByVal Amounts As ArrayList, ByVal ReleasedBefore As ArrayList)
+        Dim Report As New rptPPSCollection With {.Residents = Residents, .Amounts = Amounts, .DebtNumbers = ReleasedBefore}
+        Report.Run()
+        Dim Export As New GrapeCity.ActiveReports.Export.Excel.Section.XlsExport
+        Export.Export(Report.Document, FileName)
+    End Sub
+
+    ''' <summary>Property retired in the period for replacement, of one resident or a property group.</summary>
+    Public Sub RunReplacementPropertyReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Resident As FinancialEntity, ByVal Group As PropertyGroup, ByVal StartDate As Date, ByVal EndDate As Date, ByVal InventoryEntityID As Integer)
+        RunPropertyList(Destination, ResidentPropertyList.DBFindEnum.ByEntityIDRetired, "Replacement Property", Resident, Group, StartDate, EndDate, InventoryEntityID)
+    End Sub
+
+    ''' <summary>The property items a resident (or every resident) holds, to pick replacements from.</summary>
+    Public Sub RunPropertyReplacementInventoryReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Resident As FinancialEntity, ByVal AsOf As Date, ByVal InventoryEntityID As Integer)
+        If Resident Is Nothing Then
+            RunPropertyInventory(Destination, ResidentPropertyList.DBFindEnum.AllActiveAssigned, 0, "Property Replacement Inventory", InventoryEntityID, True)
+        Else
+            RunPropertyInventory(Destination, ResidentPropertyList.DBFindEnum.ByEntityIDActive, Resident.EntityID, "Property Replacement Inventory", InventoryEntityID, True)
+        End If
+    End Sub
+
+    ''' <summary>The property the facility received in the period, of a property group or all.</summary>
+    Public Sub RunFacilityReceivedPropertyReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Group As PropertyGroup, ByVal StartDate As Date, ByVal EndDate As Date, ByVal IncludeInactive As Boolean, ByVal InventoryEntityID As Integer)
+        Dim Items As New ResidentPropertyList
+        Items.DBFindByDatePosted(True, ResidentPropertyList.DBFindEnum.AllByDateFacilityReceived, If(Group Is Nothing, 0, Group.PropertyGroupID), Nothing, StartDate, EndDate, InventoryEntityID)
+        Dim Report As New rptResidentProperty With {.ShowDateGroup = True, .ShowItemNumber = True, .ShowLocation = True, .ShowUser = True, .ShowValue = True}
+        Report.ResidentPropertyList = Items
+        Report.Title = "Facility Received Property"
+        Report.Subtitle = If(Group Is Nothing, "", Group.ToString & vbCrLf) & TransactionSubtitle(StartDate, EndDate)
+        ShowReport(Destination, Report, "", 1)
+    End Sub
+
+#End Region
+
+#Region "ISBA, fund reports, purchasing and sales"
+
+    ''' <summary>The accounts of one bank account (0: all) whose numbers lie in [FromNumber, ToNumber).</summary>
+    Private Function AccountsInRange(ByVal BankAccountID As Integer, ByVal FromNumber As Integer, ByVal ToNumber As Integer) As AccountList
+        Dim All As New AccountList
+        All.DBFind(True, AccountList.DBFindEnum.All, 0)
+        Dim Accounts As New AccountList
+        All.CopyInto(Accounts.BaseDataset, "AccountNumber >= " & FromNumber & " AND AccountNumber < " & ToNumber & If(BankAccountID > 0, " AND BankAccountID = " & BankAccountID, ""))
+        Accounts.ActivateFilter("", "Type ASC, AccountNumber ASC, SubAccountKey ASC, EntityID ASC", DataViewRowState.CurrentRows)
+        Return Accounts
+    End Function
+
+    ''' <summary>The ISBA form 380: receipts (the income accounts) and disbursements (the expense accounts) of the period.</summary>
+    Public Sub RunISBA380Report(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date, ByVal BankAccountID As Integer)
+        Dim Report As New rptISBA380 With {.StartDate = StartDate, .SinceDate = EndDate, .UseStartDate = True, .UseSinceDate = True, .ShowSubAccounts = True}
+        Report._ReceiptAccounts = AccountsInRange(BankAccountID, 4000, 5000)
+        Report._DisburseAccounts = AccountsInRange(BankAccountID, 5000, 6000)
+        ShowTitled(Destination, Report, "ISBA Form 380", PeriodSubTitle(StartDate, EndDate, BankAccountID))
+    End Sub
+
+    ''' <summary>The ISBA CAR-1 form of one bank account's accounts over the period; the report reads the site's contact itself.</summary>
+    Public Sub RunISBACar1Report(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date, ByVal BankAccountID As Integer)
+        Dim Report As New rptISBACar1 With {.StartDate = StartDate, .SinceDate = EndDate, .UseStartDate = True, .UseSinceDate = True, .BankAccountID = BankAccountID}
+        Report._Accounts = AccountsInRange(BankAccountID, 0, Integer.MaxValue)
+        ShowTitled(Destination, Report, "ISBA CAR-1", PeriodSubTitle(StartDate, EndDate, BankAccountID))
+    End Sub
+
+    ''' <summary>The ACH debits and deposits of a fund in the period.</summary>
+    Public Sub RunAchCollectionsReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Fund As FinancialEntity, ByVal StartDate As Date, ByVal EndDate As Date, ByVal BankAccounts As BankAccountList)
+        Dim Transactions As New TransactionList
+        Transactions.DBFind(True, TransactionList.DBFindEnum.AchDebitsAndDepositsByFundID, Fund.EntityID, 0, StartDate, EndDate, -1, -1, BankAccounts)
+        Dim Report As New rptCollectionsByFund With {.Entity = Fund}
+        Report.Transactions = Transactions
+        ShowTitled(Destination, Report, Fund.DisplayName & " ACH Collections", TransactionSubtitle(StartDate, EndDate) & GetReportBankAccountSubtitle(BankAccounts))
+    End Sub
+
+    ''' <summary>The invoices of a fund in the period: all, the local (onsite) or the online ones.</summary>
+    Public Sub RunInvoiceReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Fund As FinancialEntity, ByVal StartDate As Date, ByVal EndDate As Date, ByVal BankAccounts As BankAccountList, ByVal RunMode As InvoiceRunModeEnum)
+        Dim Invoices As New TransactionList
+        Invoices.DBFind(True, TransactionList.DBFindEnum.EntityInvoices, Fund.EntityID, 0, StartDate, EndDate, -1, -1, BankAccounts)
+        Select Case RunMode
+            Case InvoiceRunModeEnum.Local : Invoices.ActivateFilter("IsOnsite = 1", "DatePosted ASC", DataViewRowState.CurrentRows)
+            Case InvoiceRunModeEnum.Online : Invoices.ActivateFilter("IsOnsite = 0", "DatePosted ASC", DataViewRowState.CurrentRows)
+        End Select
+        Dim Report As New rptInvoices
+        Report.Transactions = Invoices
+        ShowTitled(Destination, Report, Fund.DisplayName & " " & RunMode.ToString & " Invoices", TransactionSubtitle(StartDate, EndDate) & GetReportBankAccountSubtitle(BankAccounts))
+    End Sub
+
+    Public Sub RunVendorOrdersReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date, ByVal Vendor As FinancialEntity)
+        RunPurchaseOrderList(Destination, TransactionList.DBFindEnum.PurchaseOrdersAll, "Vendor Orders", StartDate, EndDate, Vendor)
+    End Sub
+
+    Public Sub RunPeriodPurchaseOrdersReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date, ByVal Vendor As FinancialEntity)
+        RunPurchaseOrderList(Destination, TransactionList.DBFindEnum.PurchaseOrderReceipts, "Purchase Orders Received", StartDate, EndDate, Vendor)
+    End Sub
+
+    ''' <summary>The purchase orders (or receipts) of the period, of one vendor or (Nothing) all.</summary>
+    Private Sub RunPurchaseOrderList(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Kind As TransactionList.DBFindEnum, ByVal Title As String, ByVal StartDate As Date, ByVal EndDate As Date, ByVal Vendor As FinancialEntity)
+        Dim Orders As TransactionList = FindTransactions(Kind, StartDate, EndDate, 0)
+        If Vendor IsNot Nothing Then Orders.ActivateFilter("PrimaryEntityID = " & Vendor.EntityID, "DatePosted ASC", DataViewRowState.CurrentRows)
+        Dim Report As New rptPeriodPurchaseOrders With {.StartDate = StartDate, .EndDate = EndDate}
+        Report.PurchaseOrders = Orders
+        ShowTitled(Destination, Report, Title, If(Vendor Is Nothing, "All Vendors", Vendor.DisplayName) & "  " & TransactionSubtitle(StartDate, EndDate))
+    End Sub
+
+    ''' <summary>The prices of the active products at up to three vendors, side by side.</summary>
+    Public Sub RunVendorPriceComparison(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Vendor1 As FinancialEntity, ByVal Vendor2 As FinancialEntity, ByVal Vendor3 As FinancialEntity)
+        Dim Locations As FinancialEntityList = InventoryLocationsAll()
+        Dim Report As New rptINVVendorPriceCompare With {.Vendor1 = Vendor1, .Vendor2 = Vendor2, .Vendor3 = Vendor3}
+        If Locations.Count > 0 Then Report.Inventory = Locations(0)
+        Report.Products = GetInventoryProductList(InventoryListType.AllActiveNonKitProducts, InventorySortOrder.ByCode, Locations)
+        ShowTitled(Destination, Report, "Vendor Price Comparison", "Printed: " & Date.Today.ToLongDateString)
+    End Sub
+
+    ''' <summary>The products of a list type at one inventory location with what the vendor sells them for.</summary>
+    Public Sub RunProductVendorsReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal List As InventoryListType, ByVal Sort As InventorySortOrder, ByVal Vendor As FinancialEntity, ByVal InventoryEntityID As Integer)
+        Dim Locations As FinancialEntityList = InventoryLocationsAll()
+        Locations.ActivateFilter("EntityID = " & InventoryEntityID, "", DataViewRowState.CurrentRows)
+        Dim Report As New rptINVVendorPriceCompare With {.Vendor1 = Vendor}
+        If Locations.Count > 0 Then Report.Inventory = Locations(0)
+        Report.Products = GetInventoryProductList(List, Sort, Locations)
+        ShowTitled(Destination, Report, "Product Vendors", If(Vendor Is Nothing, "", Vendor.DisplayName) & "  " & DisplayInventoryListType(If(Locations.Count > 0, Locations(0), Nothing), List))
+    End Sub
+
+    ''' <summary>The products sold in the period with their vendors' prices, at the inventory locations given.</summary>
+    Public Sub RunVendorPrices(ByVal Destination As modPrinting.ViewPrintEnum, ByVal List As InventoryListType, ByVal Sort As InventorySortOrder, ByVal Locations As FinancialEntityList, ByVal Customers As FinancialEntityList, ByVal StartDate As Date, ByVal EndDate As Date)
+        Dim Report As New rptINVVendorProductSales With {.StartDate = StartDate, .EndDate = EndDate, .Customers = Customers}
+        Report.InventoryLocations = Locations
+        If Locations.Count > 0 Then Report.Inventory = Locations(0)
+        Report.Products = GetInventoryProductList(List, Sort, Locations)
+        ShowTitled(Destination, Report, "Vendor Prices", SalesSubTitle(Customers, Sort, StartDate, EndDate))
+    End Sub
+
+    ''' <summary>The sales of the three products chosen in the options, invoice by invoice, over the period.</summary>
+    Public Sub RunSalesCompareReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date, ByVal Product1ID As Integer, ByVal Product2ID As Integer, ByVal Product3ID As Integer)
+        Dim Products As New ProductList
+        Products.DBFind(True, ProductList.DBFindEnum.AllProducts)
+        Dim Invoices As New InvoiceList
+        Invoices.DBFind(InvoiceList.DBFindEnum.AllFinalized, Nothing, StartDate, EndDate)
+        Dim Report As New rptINVProductCompare With {.Product1 = Products.Find(ProductList.FindEnum.ByProductID, Product1ID), .Product2 = Products.Find(ProductList.FindEnum.ByProductID, Product2ID), .Product3 = Products.Find(ProductList.FindEnum.ByProductID, Product3ID)}
+        Report.Transactions = CustomerInvoices(Nothing, StartDate, EndDate)
+        Report.Invoices = Invoices
+        ShowTitled(Destination, Report, "Product Sales Comparison", TransactionSubtitle(StartDate, EndDate))
+    End Sub
+
+    ''' <summary>The credits given against an invoice, among the period's invoices.</summary>
+    Public Sub RunInvoiceCreditsReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Invoice As Invoice, ByVal Invoices As InvoiceList)
+        Dim Credits As New TransactionList
+        For Each Inv As Invoice In Invoices
+            Credits.DBFind(False, TransactionList.DBFindEnum.InvoicesByCreditInvoiceID, Inv.InvoiceID)
+        Next
+        Dim Customers As New FinancialEntityList
+        If Credits.Count > 0 Then Customers.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, Credits.BuildPrimaryEntityIDList)
+        Dim Report As New rptINVCustomerCredits With {.Customers = Customers}
+        Report.Transactions = Credits
+        ShowTitled(Destination, Report, "Invoice Credits", If(Invoice Is Nothing, "", "Invoice " & Invoice.InvoiceID))
+    End Sub
+
+    ''' <summary>The commissions transferred on the period's invoices.</summary>
+    Public Sub RunCommissionTotalsReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date)
+        Dim Invoices As New InvoiceList
+        Invoices.DBFind(InvoiceList.DBFindEnum.AllFinalized, Nothing, StartDate, EndDate)
+        Dim Transfers As New TransactionList
+        For Each Inv As Invoice In Invoices
+            Transfers.DBFind(False, TransactionList.DBFindEnum.CommissionTransferByInvoiceID, Inv.InvoiceID)
+        Next
+        Dim Details As New InvoiceDetailList
+        If Invoices.Count > 0 Then Details.DBFind(True, InvoiceDetailList.DBFindEnum.ByInvoiceIDList, Invoices.BuildInvoiceIDList)
+        Dim Report As New rptCommissionTotals With {.Invoices = Invoices, .InvoiceDetails = Details}
+        Report.Transactions = Transfers
+        ShowTitled(Destination, Report, "Commission Totals", TransactionSubtitle(StartDate, EndDate))
+    End Sub
+
+    ''' <summary>One customer's invoice detail lines by product group, with the profit on each, at the average cost or the last cost.</summary>
+    Public Sub RunGroupProfitReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Customer As FinancialEntity, ByVal StartDate As Date, ByVal EndDate As Date, ByVal ByLastCost As Boolean)
+        Dim Details As New InvoiceDetailList
+        Details.DBFind(True, InvoiceDetailList.DBFindEnum.BySalesEntity, Customer.EntityID)
+        Dim Report As New rptINVGroupSales
+        Report.InvoiceDetails = Details
+        ShowTitled(Destination, Report, "Group Profit" & If(ByLastCost, " (Last Cost)", ""), Customer.DisplayName & "  " & TransactionSubtitle(StartDate, EndDate))
+    End Sub
+
+    ''' <summary>The items the customers' residents bought in the period, line by line.</summary>
+    Public Sub RunProductSalesByDetailReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Customers As FinancialEntityList, ByVal StartDate As Date, ByVal EndDate As Date, ByVal List As InventoryListType, ByVal Sort As InventorySortOrder)
+        Dim Details As New InvoiceDetailList
+        For Each Customer As FinancialEntity In Customers
+            Details.DBFind(False, InvoiceDetailList.DBFindEnum.BySalesEntity, Customer.EntityID)
+        Next
+        Dim Residents As New FinancialEntityList
+        If Details.Count > 0 Then Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, Details.BuildInvoiceOrderEntityIDList)
+        Dim Report As New rptItemSales
+        Report.Residents = Residents
+        Report.InvoiceDetails = Details
+        ShowTitled(Destination, Report, "Product Sales By Detail", SalesSubTitle(Customers, Sort, StartDate, EndDate))
+    End Sub
+
+    ''' <summary>The orders of an invoice not yet verified, with what each holds.</summary>
+    Public Sub RunINVUnverifiedOrderDetailsReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal InvoiceTransactionID As Integer)
+        Dim Orders As New CustomerEntityList
+        Orders.DBFind(True, CustomerEntityList.DBFindEnum.ByTransactionID, InvoiceTransactionID)
+        Orders.ActivateFilter("IsVerified = 0", "", DataViewRowState.CurrentRows)
+        Dim Details As New InventoryDetailList
+        Details.DBFind(True, InventoryDetailList.DBFindEnum.ByTransactionID, InvoiceTransactionID)
+        Dim Report As New rptINVUnverifiedOrderDetails With {.InventoryDetails = Details, .InvoiceReference = InvoiceReference(InvoiceTransactionID)}
+        Report.CustomerEntities = Orders
+        ShowTitled(Destination, Report, "Unverified Order Details", InvoiceReference(InvoiceTransactionID))
+    End Sub
+
+#End Region
+
+#Region "Debt payments and TRIP summary"
+
+    ''' <summary>
+    ''' The payments made in the period on debts, by fund and by debt, with each debt's payments
+    ''' listed under it; ActiveUsersOnly keeps the payments taken by users still active.
+    ''' </summary>
+    Public Sub RunDebtPaymentsReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date, ByVal ActiveUsersOnly As Boolean)
+        Dim Payments As TransactionList = FindTransactions(TransactionList.DBFindEnum.BillPaymentsALL, StartDate, EndDate, 0)
+        Payments.ActivateFilter("IsVoided = 0", "OrigTransactionID ASC, DatePosted ASC", DataViewRowState.CurrentRows)
+        Dim Bills As New TransactionList
+        If Payments.Count > 0 Then Bills.DBFind(True, TransactionList.DBFindEnum.TransactionIDInList, Payments.BuildOrigTransactionIDList)
+        Dim Users As New UserList
+        Users.DBFind(UserList.DBFindEnum.AllActiveUsers, 0)
+        Dim Payees As Dictionary(Of Integer, FinancialEntity) = AllPayees()
+        Dim Report As New rptDetailedDebt With {.ResidentPayments = New Hashtable, .GroupFundTotalNumberOfPayments = New Hashtable, .GroupFundTotalPayment = New Hashtable, .GroupFundTotalNumberOfAdjustments = New Hashtable, .GroupFundTotalAdjustments = New Hashtable, .GroupFundTotalDebt = New Hashtable,
+                                                .GroupDebtTotalNumberOfPayments = New Hashtable, .GroupDebtTotalPayment = New Hashtable, .GroupDebtTotalDebt = New Hashtable}
+        Dim Rows As New ArrayList
+        For Each Payment As Transaction In Payments
+            If ActiveUsersOnly AndAlso Users.Find(Payment.UserID) Is Nothing Then Continue For
+            Dim Bill As Transaction = Bills.Find(Payment.OrigTransactionID)
+            If Bill Is Nothing Then Continue For
+            Dim Resident As FinancialEntity = If(Payees.ContainsKey(Bill.PrimaryEntityID), Payees(Bill.PrimaryEntityID), New FinancialEntity)
+            Dim Category As String = If(Payees.ContainsKey(Bill.SecEntityID), Payees(Bill.SecEntityID).DisplayName, "")
+            Dim Row As New rptDetailedDebt.ReportModel With {.ResidentID = Resident.ResidentIDString, .ResidentName = Resident.DisplayName, .Category = Category, .ContractDate = Bill.DatePosted.ToShortDateString,
+                .Payment = Payment.WriteAmount, .DebtAmount = Bill.WriteAmount, .CurrentAmountPaid = Bill.ClrAmount, .OriginalTransactionID = CStr(Bill.TransactionID),
+                .TransactionDate = Payment.DatePosted.ToShortDateString, .TransactionID = CStr(Payment.TransactionID), .TransactionType = "Payment"}
+            If Not Report.ResidentPayments.ContainsKey(Row.OriginalTransactionID) Then
+                Report.ResidentPayments(Row.OriginalTransactionID) = New ArrayList
+                Rows.Add(Row)
+                Report.TotalDebt += Bill.WriteAmount
+                AddTo(Report.GroupFundTotalDebt, Category, Bill.WriteAmount)
+                AddTo(Report.GroupDebtTotalDebt, Row.OriginalTransactionID, Bill.WriteAmount)
+            End If
+            Report.ResidentPayments(Row.OriginalTransactionID).Add(Row)
+            Report.TotalNumberOfPayments += 1
+            Report.TotalPayment += Payment.WriteAmount
+            AddTo(Report.GroupFundTotalNumberOfPayments, Category, 1)
+            AddTo(Report.GroupFundTotalPayment, Category, Payment.WriteAmount)
+            AddTo(Report.GroupFundTotalNumberOfAdjustments, Category, 0)
+            AddTo(Report.GroupFundTotalAdjustments, Category, 0)
+            AddTo(Report.GroupDebtTotalNumberOfPayments, Row.OriginalTransactionID, 1)
+            AddTo(Report.GroupDebtTotalPayment, Row.OriginalTransactionID, Payment.WriteAmount)
+        Next
+        Rows.Sort(New DebtRowOrder)
+        Report.Debt = Rows
+        ShowTitled(Destination, Report, "Debt Payments", TransactionSubtitle(StartDate, EndDate) & If(ActiveUsersOnly, vbCrLf & "Active users only", ""))
+    End Sub
+
+    Private Sub AddTo(ByVal Totals As Hashtable, ByVal Key As String, ByVal Amount As Long)
+        Totals(Key) = If(Totals.ContainsKey(Key), CLng(Totals(Key)), 0L) + Amount
+    End Sub
+
+    ''' <summary>Debts by fund, then by resident name.</summary>
+    Private Class DebtRowOrder
+        Implements IComparer
+        Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements IComparer.Compare
+            Dim a As rptDetailedDebt.ReportModel = CType(x, rptDetailedDebt.ReportModel), b As rptDetailedDebt.ReportModel = CType(y, rptDetailedDebt.ReportModel)
+            Dim ByCategory As Integer = String.Compare(a.Category, b.Category)
+            Return If(ByCategory <> 0, ByCategory, String.Compare(a.ResidentName, b.ResidentName))
+        End Function
+    End Class
+
+    ''' <summary>The debts sent to TRIP in the period, by resident and debt number.</summary>
+    Public Sub RunTRIPSummaryReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date)
+        Dim Transfers As TransactionList = FindTransactions(TransactionList.DBFindEnum.AllTRIPDebtTransfers, StartDate, EndDate, 0)
+        Dim Residents As New FinancialEntityList
+        If Transfers.Count > 0 Then Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, Transfers.BuildPrimaryEntityIDList)
+        ShowTitled(Destination, New rptAllTRIPDebts With {.Residents = Residents, .Transactions = Transfers}, "TRIP Debt Summary", TransactionSubtitle(StartDate, EndDate))
+    End Sub
+
+#End Region
+
+#Region "Fund commissions"
+
+    ''' <summary>The sales tax (the jail's commissions) of the fund's sales in the period.</summary>
+    Public Sub RunJailCommissionsReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Fund As FinancialEntity, ByVal StartDate As Date, ByVal EndDate As Date, ByVal BankAccounts As BankAccountList)
+        RunSalesTaxReport(Destination, Fund, StartDate, EndDate, InventoryListType.AllProducts, InventorySortOrder.ByCode)
+    End Sub
+
+#End Region
+
+#Region "Commission transfers"
+
+    ''' <summary>
+    ''' The commission an invoice transferred: its lines at the invoice's commission rate, against
+    ''' the invoice of the same reference it was taken from.
+    ''' </summary>
+    Public Sub RunCommissionTransferDetailReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal InvoiceID As Integer)
+        Dim Invoices As New InvoiceList
+        Invoices.DBFind(InvoiceList.DBFindEnum.ByInvoiceID, InvoiceID)
+        If Invoices.Count = 0 Then Exit Sub
+        Dim Invoice As Invoice = Invoices(0)
+        Dim SameReference As New InvoiceList
+        SameReference.DBFind(InvoiceList.DBFindEnum.ByReference, Invoice.Reference)
+        SameReference.ActivateFilter("InvoiceID <> " & InvoiceID, "", DataViewRowState.CurrentRows)
+        Dim Details As New InvoiceDetailList
+        Details.DBFind(True, InvoiceDetailList.DBFindEnum.ByInvoiceID, InvoiceID)
+        Dim Products As New ProductList
+        Products.DBFind(True, ProductList.DBFindEnum.AllProducts)
+        Dim Report As New rptCommissionTransferDetails With {.Invoice = Invoice, .CommissionPercent = Invoice.CommissionPercent, .InvoiceDetails = Details}
+        Report.ReferenceInvoice = If(SameReference.Count > 0, SameReference(0), Invoice)
+        Report.Products = Products
+        ShowTitled(Destination, Report, "Commission Transfer Details", "Invoice " & Invoice.Reference)
     End Sub
 
 #End Region

@@ -237,7 +237,7 @@ Module modStartup
                 '4/17/08 -  Handle site name from commandline for assset laundry
                 Dim iSites As New libLockdown.SiteList
                 Dim lSite As libLockdown.Site
-                iSites.DBFind(libLockdown.SiteList.DBFindEnum.bySiteName, strSite)
+                iSites.DBFind(libLockdown.SiteList.DBFindEnum.ByName, strSite)
                 If iSites.Count > 0 Then
                     For Each lSite In iSites
                         If lSite.SiteID = libLockdown.Globals.GlobalSettings.SiteOptions.DefaultSiteID Then
@@ -340,7 +340,7 @@ Module modStartup
                     Try
                         Dim iSites As New libLockdown.SiteList
                         Dim lSite As libLockdown.Site
-                        iSites.DBFind(libLockdown.SiteList.DBFindEnum.bySiteName, strSite)
+                        iSites.DBFind(libLockdown.SiteList.DBFindEnum.ByName, strSite)
                         If iSites.Count > 0 Then
                             For Each lSite In iSites
                                 If lSite.SiteID = libLockdown.Globals.GlobalSettings.SiteOptions.DefaultSiteID Then

@@ -303,6 +303,13 @@ Partial Public Class rptBalanceSheet
       End If
    End Sub
 
+   Private Sub ghAccount_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles ghAccount.Format
+      If Not _Account Is Nothing Then
+         lblAccountNumber.Text = _Account.AccountNumber
+         lblAccountName.Text = _Accounts.GetAccountTypeGroupName(_Account.AccountNumber)
+      End If
+   End Sub
+
    Private Function IsDebitBalance(Account As Account) As Boolean
       Select Case Account.AccountNumber
 

@@ -71,7 +71,7 @@ Public Class rptDebitCardReleases
 
             ' The web lookup runs only when some release needs it. Otherwise _CardGUIDs stays an
             ' empty Hashtable.
-            If GUIDs.Count > 0 Then _CardGUIDs = GetLast4DigitCardNumbers(Globals.GlobalSettings.UserOptions.DebitCode, GUIDs, WSTokenManager.GetServiceAnswerComponents(Of libDebitCards.SecureDebitCards.AccessTokenAnswerComponents)(modMisc.GetCreds))
+            If GUIDs.Count > 0 Then _CardGUIDs = libDebitCards.ModGeneral.GetLast4DigitCardNumbers(Globals.GlobalSettings.UserOptions.DebitCode, GUIDs, WSTokenManager.GetServiceAnswerComponents(Of libDebitCards.SecureDebitCards.AccessTokenAnswerComponents)(modMisc.GetCreds))
             ' FetchData reads this enumerator, so this property must be set before the report
             ' runs.
             _DebitReleasesEnumerator = _DebitReleases.GetEnumerator

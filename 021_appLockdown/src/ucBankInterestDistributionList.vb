@@ -62,7 +62,7 @@ Public Class ucBankInterestDistributionList
 
         If gridTransactions.Selected.Rows Is Nothing OrElse gridTransactions.Selected.Rows.Count = 0 Then
             MessageBox.Show("Please select a transaction first", "Lockdown", MessageBoxButtons.OK)
-        ElseIf GlobalSettings.BankAccounts.Find(BankAccountList.FindEnum.BankAccountID, gridTransactions.Selected.Rows(0).Cells("BankAccountID").Value) Is Nothing Then
+        ElseIf GlobalSettings.BankAccounts.Find(BankAccountList.FindEnum.ByID, gridTransactions.Selected.Rows(0).Cells("BankAccountID").Value) Is Nothing Then
             MsgBox("You do not have access to the bank account required to fix this transaction.")
         Else
             tmpTransaction = Transactions.Find(gridTransactions.Selected.Rows(0).Cells("TransactionID").Value)

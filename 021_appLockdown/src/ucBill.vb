@@ -128,7 +128,7 @@ Public Class ucBill
         cmbTag.Items.Clear()
         cmbTag.Items.Add(New Infragistics.Win.ValueListItem With {.DisplayText = "(None)", .DataValue = Nothing})
         Dim p As New TagList
-        p.DBFind(TagList.DBFindEnum.dbfIsActive, 0)
+        p.DBFind(TagList.DBFindEnum.AllActive, 0)
         For Each tagItem As Tag In p
             cmbTag.Items.Add(New Infragistics.Win.ValueListItem With {.DisplayText = tagItem.Name, .DataValue = tagItem})
         Next

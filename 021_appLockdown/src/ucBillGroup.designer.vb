@@ -580,7 +580,7 @@ Partial Class ucBillGroup
         FinancialEntity1.DriversLicense = ""
         FinancialEntity1.EMType = ""
         FinancialEntity1.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Unknown
-        FinancialEntity1.EthnicCode = libLockdown.FinancialEntity.EthnicGroupEnum.Unknown
+        FinancialEntity1.EthnicCode = libLockdown.FinancialEntity.EthnicGroupEnum.Unspecified
         FinancialEntity1.EthnicCodeInt = 0
         FinancialEntity1.FederalID = ""
         FinancialEntity1.FirstName = ""
@@ -669,7 +669,7 @@ Partial Class ucBillGroup
         FinancialEntity2.DriversLicense = ""
         FinancialEntity2.EMType = ""
         FinancialEntity2.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Unknown
-        FinancialEntity2.EthnicCode = libLockdown.FinancialEntity.EthnicGroupEnum.Unknown
+        FinancialEntity2.EthnicCode = libLockdown.FinancialEntity.EthnicGroupEnum.Unspecified
         FinancialEntity2.EthnicCodeInt = 0
         FinancialEntity2.FederalID = ""
         FinancialEntity2.FirstName = ""

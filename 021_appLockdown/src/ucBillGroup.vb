@@ -271,16 +271,16 @@ Public Class ucBillGroup
             ' A restriction marked both manual and auto runs both queries in turn.
             If restric.IsManualAssign Then
                 If chkAllowClosed.Checked Then
-                    Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.EntityGroup, DirectCast(FinancialEntity.EntityGroupEnum.Resident, System.Enum), 0, 0, rList, clDatabase.SearchParameterGroup.LogicalOperationEnum.And)
+                    Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.EntityGroup, DirectCast(FinancialEntity.EntityGroupEnum.Resident, System.Enum), 0, 0, rList, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
                 Else
-                    Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.FindActivePlusNames, DirectCast(FinancialEntity.EntityGroupEnum.Resident, System.Enum), 0, 0, rList, clDatabase.SearchParameterGroup.LogicalOperationEnum.And)
+                    Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.FindActivePlusNames, DirectCast(FinancialEntity.EntityGroupEnum.Resident, System.Enum), 0, 0, rList, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
                 End If
             End If
             If restric.IsAutoAssign Then
                 If chkAllowClosed.Checked Then
-                    Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.EntityGroup, DirectCast(FinancialEntity.EntityGroupEnum.Resident, System.Enum), 0, 0, rList, False, clDatabase.SearchParameterGroup.LogicalOperationEnum.Or, True, True)
+                    Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.EntityGroup, DirectCast(FinancialEntity.EntityGroupEnum.Resident, System.Enum), 0, 0, rList, False, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation, True, True)
                 Else
-                    Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.FindActivePlusNames, DirectCast(FinancialEntity.EntityGroupEnum.Resident, System.Enum), 0, 0, rList, False, clDatabase.SearchParameterGroup.LogicalOperationEnum.Or, True, True)
+                    Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.FindActivePlusNames, DirectCast(FinancialEntity.EntityGroupEnum.Resident, System.Enum), 0, 0, rList, False, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation, True, True)
                 End If
             End If
             BindResidentGrid()

@@ -115,7 +115,7 @@ Public Class ucCheckDesigner
         cmbFormat.Items.Add(i)
 
         i = New Infragistics.Win.ValueListItem()
-        i.DataValue = CheckFormats.CheckFormatTypes.Laser1 'Laser 1
+        i.DataValue = CheckFormats.CheckFormatTypes.GenericLaser1 'Laser 1
         i.DisplayText = "Laser 1"
         cmbFormat.Items.Add(i)
 

@@ -298,7 +298,7 @@ Partial Public Class ucCheckRegister
 
         ' Only for this positive-pay format: after a void, every uncleared item for the cash
         ' drawer's bank account is exported again. Nothing is exported when none remain.
-        If GlobalSettings.UserOptions.PositivePayFormat("") = TFFileIOBase.PositivePayFormats.achPositPayBBandT2 Then
+        If GlobalSettings.UserOptions.PositivePayFormat("") = TFFileIOBase.PositivePayFormats.BBandT2 Then
             Dim pp As New PositivePayBBandT2
             Dim tl As New TransactionList
             Call tl.DBFind(True, TransactionList.DBFindEnum.dbfUnclearedLongIDAndTransactionType, GlobalSettings.CashDrawer.BankAccountID)

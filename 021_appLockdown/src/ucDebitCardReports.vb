@@ -21,7 +21,7 @@ Public Class ucDebitCardReports
 
     Public Sub Start()
         _bLoading = True
-        If GlobalSettings.UserOptions.DebitCardLibrary() = 0 AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.WORK_RELEASE_MENU) AndAlso GlobalSettings.UserOptions.DebitWorkReleaseEnabled Then
+        If GlobalSettings.UserOptions.DebitCardLibrary() = 0 AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.WorkRelease) AndAlso GlobalSettings.UserOptions.DebitWorkReleaseEnabled Then
             chkWRDebitCardLoads.Visible = True
             chkWRDebitCardUnloads.Visible = True
         End If

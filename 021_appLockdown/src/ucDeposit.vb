@@ -249,7 +249,7 @@ Public Class ucDeposit
 
         ' The drawer list is loaded once here. InitializeRow looks up drawer names in it, so it
         ' must be filled before any rows are bound.
-        _CashDrawers.DBFind(libLockdown.CashDrawerList.DBFindEnum.ReturnAll, 0)
+        _CashDrawers.DBFind(libLockdown.CashDrawerList.DBFindEnum.All, 0)
 
         ' Must run before LoadTransactions, which reads the combo's item count and selection to
         ' choose the query.
@@ -269,7 +269,7 @@ Public Class ucDeposit
         If libLockdown.Globals.GlobalSettings.UserOptions.EnableCashDrawerStashing AndAlso (libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.AllowViewStashes) OrElse _
                 libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.AllowBuyStashes)) Then
             Dim list As New libLockdown.TransactionGroupList
-            list.DBFind(libLockdown.TransactionGroupList.DBFindEnum.ByType, libLockdown.TransactionGroup.Types.CashDrawerStash)
+            list.DBFind(libLockdown.TransactionGroupList.DBFindEnum.ByType, libLockdown.TransactionGroup.Types.Stash)
             ' The notice shows only when at least one stash group exists.
             picInfo.Visible = (list.Count > 0)
             lblInfo.Visible = (list.Count > 0)

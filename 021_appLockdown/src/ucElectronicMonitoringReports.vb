@@ -79,7 +79,7 @@ Public Class ucElectronicMonitoringReports
                     _Sort = ElectronicMonitoringSortOrder.District
                     TmpString = "District"
                 Case 4 ' EM Type
-                    _Sort = ElectronicMonitoringSortOrder.EMType
+                    _Sort = ElectronicMonitoringSortOrder.Type
                     TmpString = "Type"
                 Case 5 ' officer id
                     _Sort = ElectronicMonitoringSortOrder.Officer

@@ -160,5 +160,35 @@ Partial Public Class ucFundPrinting
         RunResidentDebtReport(Destination, ListType, NameSort, True)
     End Sub
 
+    ''' <summary>The profit swept out of the fund in the period, each sweep named by the fund it went to.</summary>
+    Private Sub RunSweptProfitReport(ByVal Destination As modPrinting.ViewPrintEnum)
+        Dim Sweeps As New TransactionList
+        Sweeps.DBFind(True, TransactionList.DBFindEnum.FundSweeps, _Fund.EntityID, 0, _StartDate, _EndDate, -1, -1, _BankAccounts)
+        Dim rpt As New rptFundSweep With {.TargetFund = _Fund, .UseSecEntityName = True}
+        rpt.Transactions = Sweeps
+        rpt.Title = _Fund.DisplayName & " Profit Swept Out"
+        rpt.SubTitle = PeriodSubTitle() & vbNewLine & BankAccountSubtitle()
+        ShowReport(Destination, rpt, "", 1)
+    End Sub
+
+    ''' <summary>The receipt of each bill the fund billed in the period.</summary>
+    Private Sub RunBillingReceiptsReport(ByVal Destination As modPrinting.ViewPrintEnum)
+        Dim Bills As New TransactionList
+        Bills.DBFind(True, TransactionList.DBFindEnum.dbfBillingInPeriod, _Fund.EntityID, 0, _StartDate, _EndDate, -1, -1, _BankAccounts, cmbTags.SelectedItem.DataValue)
+        For Each Bill As Transaction In Bills
+            PrintReceipt(Destination, Bill.TransactionID)
+        Next
+    End Sub
+
+    ''' <summary>The phone time the residents bought and were refunded in the period.</summary>
+    Private Sub RunDebitTimePhoneReport(ByVal Destination As modPrinting.ViewPrintEnum)
+        Dim Phone As New TransactionList
+        Phone.DBFind(True, TransactionList.DBFindEnum.PhoneTransactionList, 0, 0, _StartDate, _EndDate, -1, -1, _BankAccounts)
+        Dim rpt As New rptTransactions With {.StartDate = _StartDate, .EndDate = _EndDate, .GroupByPrimaryEntity = True}
+        rpt.Transactions = Phone
+        rpt.Title = "Debit Time Summary"
+        rpt.SubTitle = PeriodSubTitle() & vbNewLine & BankAccountSubtitle()
+        ShowReport(Destination, rpt, "", 1)
+    End Sub
 
 End Class

@@ -99,7 +99,7 @@ Public Class ucFundSweep
     ''' </summary>
     Private Sub LoadCashDrawerFundIDs()
         Dim drawers As New CashDrawerList
-        drawers.DBFind(CashDrawerList.DBFindEnum.SrchAll, 0)
+        drawers.DBFind(CashDrawerList.DBFindEnum.All, 0)
         For Each drawer As CashDrawer In drawers
             If drawer.BankingFeeFundID <> 0 Then
                 Me._CashDrawerFundIDs.Add(drawer.BankingFeeFundID)
@@ -401,7 +401,7 @@ Public Class ucFundSweep
                 Else
                     'Check if the FundGroup is in the list of FundGroups
                     Dim FundGroups As New FundGroupsList
-                    FundGroups.DBFind(FundGroupsList.DBFindEnum.SrchAll, Nothing)
+                    FundGroups.DBFind(FundGroupsList.DBFindEnum.All_OrderedByName, Nothing)
                     ' Zero means no group. Groups are reloaded so a group removed since the screen
                     ' opened stops the save.
                     If fefund.FundGroupID > 0 Then

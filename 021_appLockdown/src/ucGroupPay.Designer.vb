@@ -578,7 +578,7 @@ Partial Class ucGroupPay
         FinancialEntity3.DriversLicense = ""
         FinancialEntity3.EMType = ""
         FinancialEntity3.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Unknown
-        FinancialEntity3.EthnicCode = libLockdown.FinancialEntity.EthnicGroupEnum.Unknown
+        FinancialEntity3.EthnicCode = libLockdown.FinancialEntity.EthnicGroupEnum.Unspecified
         FinancialEntity3.EthnicCodeInt = 0
         FinancialEntity3.FederalID = ""
         FinancialEntity3.FirstName = ""
@@ -667,7 +667,7 @@ Partial Class ucGroupPay
         FinancialEntity4.DriversLicense = ""
         FinancialEntity4.EMType = ""
         FinancialEntity4.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Unknown
-        FinancialEntity4.EthnicCode = libLockdown.FinancialEntity.EthnicGroupEnum.Unknown
+        FinancialEntity4.EthnicCode = libLockdown.FinancialEntity.EthnicGroupEnum.Unspecified
         FinancialEntity4.EthnicCodeInt = 0
         FinancialEntity4.FederalID = ""
         FinancialEntity4.FirstName = ""

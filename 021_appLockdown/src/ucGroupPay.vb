@@ -192,17 +192,17 @@ Public Class ucGroupPay
             Residents.Clear()
 
             res = New RestrictionList
-            res.DBFind(RestrictionList.DBFindEnum.FindByRestrictionID, res1.RestrictionID)
+            res.DBFind(RestrictionList.DBFindEnum.ByID, res1.RestrictionID)
             ' When a primary resident restriction is configured, it joins the chosen restriction
             ' in the search criteria.
-            If GlobalSettings.UserOptions.PrimaryResidentRestriction("") <> 0 Then res.DBFind(False, RestrictionList.DBFindEnum.FindByRestrictionID, GlobalSettings.UserOptions.PrimaryResidentRestriction(""))
+            If GlobalSettings.UserOptions.PrimaryResidentRestriction("") <> 0 Then res.DBFind(False, RestrictionList.DBFindEnum.ByID, GlobalSettings.UserOptions.PrimaryResidentRestriction(""))
 
             ' A restriction may be both manual and auto assign, in which case both searches run.
             If res1.IsManualAssign Then
-                Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.FindByGroupWithRestriction, FinancialEntity.EntityGroupEnum.Resident, 0, 0, res, SearchParameterGroup.LogicalOperationEnum.OrOp)
+                Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.FindByGroupWithRestriction, FinancialEntity.EntityGroupEnum.Resident, 0, 0, res, SearchParameterGroup.LogicalOperationEnum.OrOperation)
             End If
             If res1.IsAutoAssign Then
-                Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.FindByGroupWithRestriction, FinancialEntity.EntityGroupEnum.Resident, 0, 0, res, False, SearchParameterGroup.LogicalOperationEnum.AndOp, True, True)
+                Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.FindByGroupWithRestriction, FinancialEntity.EntityGroupEnum.Resident, 0, 0, res, False, SearchParameterGroup.LogicalOperationEnum.AndOperation, True, True)
             End If
 
             BindResidentGrid()

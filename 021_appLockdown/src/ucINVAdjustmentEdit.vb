@@ -80,32 +80,32 @@ Public Class ucINVAdjustmentEdit
 
         Reason = New ValueListItem
         Reason.DisplayText = " "
-        Reason.DataValue = Transaction.InventoryAdjustReasonCodeEnum.iarcUndefined
+        Reason.DataValue = Transaction.InventoryAdjustReasonCodeEnum.UNKNOWN
         cmbAdjustmentReasonCode.Items.Add(Reason)
 
         Reason = New ValueListItem
         Reason.DisplayText = "Cycle Count"
-        Reason.DataValue = Transaction.InventoryAdjustReasonCodeEnum.iarcCycleCount
+        Reason.DataValue = Transaction.InventoryAdjustReasonCodeEnum.CycleCount
         cmbAdjustmentReasonCode.Items.Add(Reason)
 
         Reason = New ValueListItem
         Reason.DisplayText = "Damage"
-        Reason.DataValue = Transaction.InventoryAdjustReasonCodeEnum.iarcDamage
+        Reason.DataValue = Transaction.InventoryAdjustReasonCodeEnum.Damage
         cmbAdjustmentReasonCode.Items.Add(Reason)
 
         Reason = New ValueListItem
         Reason.DisplayText = "Date Code"
-        Reason.DataValue = Transaction.InventoryAdjustReasonCodeEnum.iarcDateCode
+        Reason.DataValue = Transaction.InventoryAdjustReasonCodeEnum.DateCode
         cmbAdjustmentReasonCode.Items.Add(Reason)
 
         Reason = New ValueListItem
         Reason.DisplayText = "Theft"
-        Reason.DataValue = Transaction.InventoryAdjustReasonCodeEnum.iarcTheft
+        Reason.DataValue = Transaction.InventoryAdjustReasonCodeEnum.Theft
         cmbAdjustmentReasonCode.Items.Add(Reason)
 
         Reason = New ValueListItem
         Reason.DisplayText = "Returned to Vendor"
-        Reason.DataValue = Transaction.InventoryAdjustReasonCodeEnum.iarcReturnToVendor
+        Reason.DataValue = Transaction.InventoryAdjustReasonCodeEnum.ReturnedToVendor
         cmbAdjustmentReasonCode.Items.Add(Reason)
 
         Reason = New ValueListItem
@@ -149,8 +149,8 @@ Public Class ucINVAdjustmentEdit
         Dim Onsite As ProductPrice
         Dim ivp As InventoryProduct
 
-        Prd = Products.Find(ProductList.FindEnum.dbfByID, e.Row.Cells("ProductID").Value)
-        ivp = _InventoryProducts.Find(InventoryProductList.FindEnum.dbfByProduct, e.Row.Cells("ProductID").Value)
+        Prd = Products.Find(ProductList.FindEnum.ByProductID, e.Row.Cells("ProductID").Value)
+        ivp = _InventoryProducts.Find(InventoryProductList.FindEnum.ByProductID, e.Row.Cells("ProductID").Value)
 
         If Prd IsNot Nothing And ivp IsNot Nothing Then
             e.Row.Cells("QtyAvailable").Value = Prd.GetQtyAvailable(_ProductAccounts, _Inventory, Now, True)
@@ -373,12 +373,12 @@ Public Class ucINVAdjustmentEdit
             If IsNumeric(Row.Cells("QtyAdjust").Value) Then
                 Kit = Nothing
                 Bulk = Nothing
-                Prd = Products.Find(ProductList.FindEnum.dbfByID, Row.Cells("ProductID").Value)
+                Prd = Products.Find(ProductList.FindEnum.ByProductID, Row.Cells("ProductID").Value)
                 AdjQty = CLng(Row.Cells("QtyAdjust").Value)
                 If Prd.IsKit Then
                     Kit = _KitProducts.Find(KitProductsList.FindEnum.dbfByBulkID, Prd.ProductID)
                     If Kit IsNot Nothing Then
-                        Bulk = Products.Find(ProductList.FindEnum.dbfByID, Kit.PartProductID)
+                        Bulk = Products.Find(ProductList.FindEnum.ByProductID, Kit.PartProductID)
                         If Bulk IsNot Nothing Then
                             AdjQty = AdjQty * Kit.Qty
                         Else
@@ -666,7 +666,7 @@ NextIteration:
             _VendorProducts.DBFind(VendorProductList.DBFindEnum.All, 0)
             _Vendors.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Vendor)
 
-            _InventoryProducts.DBFind(True, InventoryProductList.DBFindEnum.dbfByInventory, _Inventory.InventoryID)
+            _InventoryProducts.DBFind(True, InventoryProductList.DBFindEnum.ByInventoryID, _Inventory.InventoryID)
             Call DisplayProducts()
 
             Cursor.Current = Cursors.Default

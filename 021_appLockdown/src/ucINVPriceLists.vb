@@ -132,7 +132,7 @@ Public Class ucINVPriceLists
             Dim NewForm As New frmINVPriceListEdit
             ' This edits the object already held in PriceLists, not a fresh copy from the
             ' database.
-            NewForm.PriceList = PriceLists.Find(PriceListList.FindEnum.PriceListID, CType(gridPricelists.Selected.Rows(0).Cells.Item("PriceListID").Text, Long))
+            NewForm.PriceList = PriceLists.Find(PriceListList.FindEnum.ByID, CType(gridPricelists.Selected.Rows(0).Cells.Item("PriceListID").Text, Long))
             NewForm.ShowDialog()
             LoadPriceLists()
         End If
@@ -193,7 +193,7 @@ Public Class ucINVPriceLists
                 ' The pricelist is fetched again by ID rather than taken from the grid. If another
                 ' user has already removed it, Count is 0 and nothing is deleted.
                 Dim Orig As New PriceListList
-                Orig.DBFind(PriceListList.DBFindEnum.PriceListID, PLID)
+                Orig.DBFind(PriceListList.DBFindEnum.ByID, PLID)
                 If Orig.Count < 1 Then
                     MsgBox("Original pricelist cannot be found for deletion.", MsgBoxStyle.Critical)
                 Else
@@ -223,7 +223,7 @@ Public Class ucINVPriceLists
             Dim PLID As Integer
             PLID = CType(gridPricelists.Selected.Rows(0).Cells.Item("PriceListID").Text, Integer)
             Dim Orig As New PriceListList
-            Orig.DBFind(PriceListList.DBFindEnum.PriceListID, PLID)
+            Orig.DBFind(PriceListList.DBFindEnum.ByID, PLID)
             If Orig.Count < 1 Then
                 MsgBox("Original pricelist cannot be found for printing.", MsgBoxStyle.Critical)
                 Exit Sub
@@ -252,7 +252,7 @@ Public Class ucINVPriceLists
         If gridPricelists.Selected.Rows.Count > 0 Then
             PLID = CType(gridPricelists.Selected.Rows(0).Cells.Item("PriceListID").Text, Integer)
             Dim Orig As New PriceListList
-            Orig.DBFind(PriceListList.DBFindEnum.PriceListID, PLID)
+            Orig.DBFind(PriceListList.DBFindEnum.ByID, PLID)
             If Orig.Count < 1 Then
                 MsgBox("Original pricelist cannot be found for exporting.", MsgBoxStyle.Critical)
                 Exit Sub
@@ -336,7 +336,7 @@ Public Class ucINVPriceLists
             Dim PLID As Integer
             PLID = CType(gridPricelists.Selected.Rows(0).Cells.Item("PriceListID").Text, Integer)
             Dim Orig As New PriceListList
-            Orig.DBFind(PriceListList.DBFindEnum.PriceListID, PLID)
+            Orig.DBFind(PriceListList.DBFindEnum.ByID, PLID)
             If Orig.Count < 1 Then
                 MsgBox("Original pricelist cannot be found for importing.", MsgBoxStyle.Critical)
                 Exit Sub
@@ -397,7 +397,7 @@ Public Class ucINVPriceLists
             Dim PL As PriceList
             Dim PLID As Integer
             PLID = CType(gridPricelists.Selected.Rows(0).Cells.Item("PriceListID").Text, Integer)
-            PLs.DBFind(PriceListList.DBFindEnum.PriceListID, PLID)
+            PLs.DBFind(PriceListList.DBFindEnum.ByID, PLID)
             If PLs.Count > 0 Then 'Warehouse menu prints regardless of pricelists that don't have products on it
                 PL = PLs.Item(0)
 

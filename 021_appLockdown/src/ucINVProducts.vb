@@ -55,7 +55,7 @@ Public Class ucINVProducts
     ''' row after the reload, and lookup errors are ignored.
     ''' </summary>
     Public Function LoadProducts(Optional ByVal ProductID As Integer = 0)
-        Products.DBFind(True, ProductList.DBFindEnum.FindAllActive, 0)
+        Products.DBFind(True, ProductList.DBFindEnum.AllActiveProducts, 0)
         Products.ActivateFilter("", "OrderCode ASC", DataViewRowState.CurrentRows)
         BindProductGrid()
 

@@ -42,7 +42,7 @@ Public Class ucINVTransactionReports
         ' The product list loads once per control; later Start calls reuse it.
         If _Products Is Nothing Then
             _Products = New ProductList
-            _Products.DBFind(True, ProductList.DBFindEnum.ActiveOnly, 0)
+            _Products.DBFind(True, ProductList.DBFindEnum.AllActiveProducts, 0)
             _Products.ActivateFilter("", "OrderCode ASC", DataViewRowState.CurrentRows)
         End If
     End Sub

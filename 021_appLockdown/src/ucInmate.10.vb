@@ -177,7 +177,7 @@ Partial Public Class ucInmate
 
     Private Sub DisplayHolds()
         Holds = New TransactionList
-        Holds.DBFind(True, TransactionList.DBFindEnum.UnpaidHoldsByEntityID, Inmate.EntityID)
+        Holds.DBFind(True, TransactionList.DBFindEnum.UnreleasedHoldsByEntityID, Inmate.EntityID)
         Holds.LoadDetailList()
 
         gridHolds.BeginUpdate()
@@ -275,7 +275,7 @@ Partial Public Class ucInmate
         Dim RequiresSignature As Boolean = False
 
         RequiresSignature = GlobalSettings.UserOptions.RequireSignatureForProperty("")
-        Dim BatchGUID As Guid = GetOpenBatchGUID(CInt(_Inmate.EntityID), ResidentProperty.PropertyBatchTypes.New, RequiresSignature)
+        Dim BatchGUID As Guid = GetOpenBatchGUID(CInt(_Inmate.EntityID), libLockdown.ResidentProperty.PropertyBatchTypes.New, RequiresSignature)
 
         ' The form opens when no signature is required, when a signature device is attached, or
         ' when the user holds the RequireSignatureForProperty permission. GetOpenBatchGUID has
@@ -301,12 +301,12 @@ Partial Public Class ucInmate
                 Dim PropToBeSigned As New ResidentPropertyList
                 ' This looks for items in this batch that have assignment status 0. Only the first
                 ' one found is passed to SignProperty.
-                PropToBeSigned.DBFind(True, ResidentPropertyList.DBFindEnum.GuidReferencesByResidentAndBatchTypeAndAssignmentStatus, BatchGUID, CInt(ResidentProperty.PropertyBatchTypes.New), 0)
+                PropToBeSigned.DBFind(True, ResidentPropertyList.DBFindEnum.GuidReferencesByResidentAndBatchTypeAndAssignmentStatus, BatchGUID, CInt(libLockdown.ResidentProperty.PropertyBatchTypes.New), 0)
                 If PropToBeSigned.Count > 0 Then
                     Dim SignResponse As New MsgBoxResult
                     SignResponse = MsgBox("The resident has property that requires a signature.  Would you like to sign for it now?", MsgBoxStyle.YesNo)
                     If SignResponse = MsgBoxResult.Yes Then
-                        Call SignProperty(Nothing, Nothing, PropToBeSigned(0), ResidentProperty.PropertyBatchTypes.New, "")
+                        Call SignProperty(Nothing, Nothing, PropToBeSigned(0), libLockdown.ResidentProperty.PropertyBatchTypes.New, "")
                     End If
                 End If
             End If
@@ -338,7 +338,7 @@ Partial Public Class ucInmate
         Dim RequiresSignature As Boolean = False
 
         RequiresSignature = GlobalSettings.UserOptions.RequireSignatureForProperty("")
-        Dim BatchGUID As Guid = GetOpenBatchGUID(CInt(_Inmate.EntityID), ResidentProperty.PropertyBatchTypes.New, RequiresSignature)
+        Dim BatchGUID As Guid = GetOpenBatchGUID(CInt(_Inmate.EntityID), libLockdown.ResidentProperty.PropertyBatchTypes.New, RequiresSignature)
 
         If RequiresSignature = False OrElse (RequiresSignature AndAlso GlobalSettings.UserOptions.SignatureDeviceAttached("")) OrElse GlobalSettings.CurrentUser.IsAllowed(RequireSignatureForProperty) Then
 
@@ -350,12 +350,12 @@ Partial Public Class ucInmate
             propDisp = frm.ShowDialog(_ResidentPropertyList)
             If RequiresSignature Then
                 Dim PropToBeSigned As New ResidentPropertyList
-                PropToBeSigned.DBFind(True, ResidentPropertyList.DBFindEnum.GuidReferencesByResidentAndBatchTypeAndAssignmentStatus, BatchGUID, CInt(ResidentProperty.PropertyBatchTypes.New), 0)
+                PropToBeSigned.DBFind(True, ResidentPropertyList.DBFindEnum.GuidReferencesByResidentAndBatchTypeAndAssignmentStatus, BatchGUID, CInt(libLockdown.ResidentProperty.PropertyBatchTypes.New), 0)
                 If PropToBeSigned.Count > 0 Then
                     Dim SignResponse As New MsgBoxResult
                     SignResponse = MsgBox("The resident has property that requires a signature.  Would you like to sign for it now?", MsgBoxStyle.YesNo)
                     If SignResponse = MsgBoxResult.Yes Then
-                        Call SignProperty(Nothing, Nothing, PropToBeSigned(0), ResidentProperty.PropertyBatchTypes.New, "")
+                        Call SignProperty(Nothing, Nothing, PropToBeSigned(0), libLockdown.ResidentProperty.PropertyBatchTypes.New, "")
                     End If
                 End If
             End If
@@ -387,7 +387,7 @@ Partial Public Class ucInmate
         Dim RequiresSignature As Boolean = False
 
         RequiresSignature = GlobalSettings.UserOptions.RequireSignatureForProperty("")
-        BatchGUID = GetOpenBatchGUID(CInt(_Inmate.EntityID), ResidentProperty.PropertyBatchTypes.New, RequiresSignature)
+        BatchGUID = GetOpenBatchGUID(CInt(_Inmate.EntityID), libLockdown.ResidentProperty.PropertyBatchTypes.New, RequiresSignature)
 
         If RequiresSignature = False OrElse (RequiresSignature AndAlso GlobalSettings.UserOptions.SignatureDeviceAttached("")) OrElse GlobalSettings.CurrentUser.IsAllowed(RequireSignatureForProperty) Then
             frmProp.Resident = _Inmate
@@ -404,12 +404,12 @@ Partial Public Class ucInmate
             Loop
             If RequiresSignature Then
                 Dim PropToBeSigned As New ResidentPropertyList
-                PropToBeSigned.DBFind(True, ResidentPropertyList.DBFindEnum.GuidReferencesByResidentAndBatchTypeAndAssignmentStatus, BatchGUID, CInt(ResidentProperty.PropertyBatchTypes.New), 0)
+                PropToBeSigned.DBFind(True, ResidentPropertyList.DBFindEnum.GuidReferencesByResidentAndBatchTypeAndAssignmentStatus, BatchGUID, CInt(libLockdown.ResidentProperty.PropertyBatchTypes.New), 0)
                 If PropToBeSigned.Count > 0 Then
                     Dim SignResponse As New MsgBoxResult
                     SignResponse = MsgBox("The resident has property that requires a signature.  Would you like to sign for it now?", MsgBoxStyle.YesNo)
                     If SignResponse = MsgBoxResult.Yes Then
-                        Call SignProperty(Nothing, Nothing, PropToBeSigned(0), ResidentProperty.PropertyBatchTypes.New, "")
+                        Call SignProperty(Nothing, Nothing, PropToBeSigned(0), libLockdown.ResidentProperty.PropertyBatchTypes.New, "")
                     End If
                 End If
             End If
@@ -433,7 +433,7 @@ Partial Public Class ucInmate
     Private Sub LoadProperty(Optional ByVal SelectedGUIDReference As String = "")
         Dim res As New ResidentPropertyList
         If lblView.Text = ViewActivePropertyMenu Then
-            res.DBFind(True, ResidentPropertyList.DBFindEnum.Active, _Inmate.EntityID, 0, 0)
+            res.DBFind(True, ResidentPropertyList.DBFindEnum.AllActive, _Inmate.EntityID, 0, 0)
         ElseIf lblView.Text = ViewRetiredPropertyMenu Then
             res.DBFind(True, ResidentPropertyList.DBFindEnum.Retired, _Inmate.EntityID, 0, 0)
         ElseIf lblView.Text = ViewReleasedPropertyMenu Then
@@ -500,7 +500,7 @@ Partial Public Class ucInmate
             If gridPayments.Selected.Rows.Count > 0 Then
                 Dim DisableRecurringTransaction As New frmPayment
                 Dim recurring As New AutoTransactionList
-                recurring.DBFind(AutoTransactionList.DBFindEnum.DBFindByPrimaryKey, CLng(gridPayments.Selected.Rows(0).Cells("AutoTransactionID").Text))
+                recurring.DBFind(AutoTransactionList.DBFindEnum.ByID, CLng(gridPayments.Selected.Rows(0).Cells("AutoTransactionID").Text))
                 If recurring.Count > 0 Then
                     Dim EditTrigger As AutoTransaction = recurring(0)
                     If GlobalSettings.CurrentFacility.FacilityID = EditTrigger.FacilityID Or GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.IsAdmin) Then
@@ -529,7 +529,7 @@ Partial Public Class ucInmate
             ans = MsgBox("Are you sure you want to disable this payment?", MsgBoxStyle.YesNoCancel, "Confirm Disable")
             If ans = MsgBoxResult.Yes Then
                 Dim recurring As New AutoTransactionList
-                recurring.DBFind(AutoTransactionList.DBFindEnum.DBFindByPrimaryKey, CLng(gridPayments.Selected.Rows(0).Cells("AutoTransactionID").Text))
+                recurring.DBFind(AutoTransactionList.DBFindEnum.ByID, CLng(gridPayments.Selected.Rows(0).Cells("AutoTransactionID").Text))
                 If recurring.Count > 0 Then
                     Dim DisableTrigger As AutoTransaction = recurring(0)
                     ' The same facility-or-administrator rule as editing applies here. Disabling

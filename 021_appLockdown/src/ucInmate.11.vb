@@ -345,9 +345,9 @@ Partial Public Class ucInmate
 
         ' increment by one letter to determine what mode to change to
         Select Case _DebtLetterMode
-            Case libLockdown.FinancialEntity.DebtLetterTypes.dtmLetter1
+            Case libLockdown.FinancialEntity.DebtLetterTypes.First
                 If HasDebtLetter2InVicinityReports Then
-                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.dtmLetter2
+                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.Second
                 ElseIf HasPaymentPlansRunning Then
                     _DebtLetterMode = FinancialEntity.DebtLetterTypes.MissedPayment
                 ElseIf HasEMOn Then
@@ -355,9 +355,9 @@ Partial Public Class ucInmate
                 ElseIf HasSupervision Then
                     _DebtLetterMode = FinancialEntity.DebtLetterTypes.Supervision
                 End If
-            Case libLockdown.FinancialEntity.DebtLetterTypes.dtmLetter2
+            Case libLockdown.FinancialEntity.DebtLetterTypes.Second
                 If HasDebtLetter3InVicinityReports Then
-                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.dtmLetter3
+                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.Third
                 ElseIf HasPaymentPlansRunning Then
                     _DebtLetterMode = FinancialEntity.DebtLetterTypes.MissedPayment
                 ElseIf HasEMOn Then
@@ -365,9 +365,9 @@ Partial Public Class ucInmate
                 ElseIf HasSupervision Then
                     _DebtLetterMode = FinancialEntity.DebtLetterTypes.Supervision
                 Else
-                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.dtmLetter1
+                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.First
                 End If
-            Case libLockdown.FinancialEntity.DebtLetterTypes.dtmLetter3
+            Case libLockdown.FinancialEntity.DebtLetterTypes.Third
                 If HasPaymentPlansRunning Then
                     _DebtLetterMode = FinancialEntity.DebtLetterTypes.MissedPayment
                 ElseIf HasEMOn Then
@@ -375,7 +375,7 @@ Partial Public Class ucInmate
                 ElseIf HasSupervision Then
                     _DebtLetterMode = FinancialEntity.DebtLetterTypes.Supervision
                 Else
-                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.dtmLetter1
+                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.First
                 End If
             Case libLockdown.FinancialEntity.DebtLetterTypes.MissedPayment
                 If HasEMOn Then
@@ -383,28 +383,28 @@ Partial Public Class ucInmate
                 ElseIf HasSupervision Then
                     _DebtLetterMode = FinancialEntity.DebtLetterTypes.Supervision
                 ElseIf HasDebtLetter1InVicinityReports Then
-                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.dtmLetter1 ' coming back full circle to Debtletter1
+                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.First ' coming back full circle to Debtletter1
                 End If
             Case libLockdown.FinancialEntity.DebtLetterTypes.ElectronicMonitoring
                 If HasSupervision Then
                     _DebtLetterMode = FinancialEntity.DebtLetterTypes.Supervision
                 ElseIf HasDebtLetter1InVicinityReports Then
-                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.dtmLetter1 ' coming back full circle to Debtletter1
+                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.First ' coming back full circle to Debtletter1
                 End If
             Case libLockdown.FinancialEntity.DebtLetterTypes.Supervision
                 If HasDebtLetter1InVicinityReports Then
-                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.dtmLetter1
+                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.First
                 ElseIf HasEMOn Then
                     _DebtLetterMode = FinancialEntity.DebtLetterTypes.ElectronicMonitoring
                 End If
         End Select
 
         Select Case _DebtLetterMode
-            Case libLockdown.FinancialEntity.DebtLetterTypes.dtmLetter1
+            Case libLockdown.FinancialEntity.DebtLetterTypes.First
                 lblDebtLetterMode.Text = "1st Letter"
-            Case libLockdown.FinancialEntity.DebtLetterTypes.dtmLetter2
+            Case libLockdown.FinancialEntity.DebtLetterTypes.Second
                 lblDebtLetterMode.Text = "2nd Letter"
-            Case libLockdown.FinancialEntity.DebtLetterTypes.dtmLetter3
+            Case libLockdown.FinancialEntity.DebtLetterTypes.Third
                 lblDebtLetterMode.Text = "3rd Letter"
             Case libLockdown.FinancialEntity.DebtLetterTypes.MissedPayment
                 lblDebtLetterMode.Text = "Missed Payment"

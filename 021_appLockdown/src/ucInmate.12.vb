@@ -41,7 +41,7 @@ Partial Public Class ucInmate
 
         Dim ds As DataSet
 
-        ds = FinancialEntityList.DBLoadDS(FinancialEntityList.DBLoadEnum.ddAll, 0, 0, 0)
+        ds = FinancialEntityList.DBLoadDS(FinancialEntityList.DBLoadEnum.District, 0, 0, 0)
 
         ' Clearing first keeps repeated calls from piling up entries. Duplicate district rows are
         ' still each added.

@@ -226,7 +226,7 @@ Partial Public Class ucInmate
         ' payment plans enabled, the label is shown but _DebtLetterMode and its text are left as
         ' they were.
         If hasLetter1 Then
-            _DebtLetterMode = FinancialEntity.DebtLetterTypes.Letter1
+            _DebtLetterMode = FinancialEntity.DebtLetterTypes.First
         ElseIf hasElectronicMonitoring Then
             _DebtLetterMode = FinancialEntity.DebtLetterTypes.ElectronicMonitoring
             lblDebtLetterMode.Text = "EM Letter"

@@ -137,7 +137,7 @@ Partial Public Class ucInmate
         ' Savings Transfer needs at least one of the two savings options and the
         ' SavingsAccountTransfer right.
         If (Not GlobalSettings.UserOptions.SavingsAccountsEnabled AndAlso Not GlobalSettings.UserOptions.VoluntarySavingsEnabled) _
-                Or Not objCurrentUser.IsAllowed(User.UserAccessFlag.SavingsAccountTransfer) Then
+                Or Not objCurrentUser.IsAllowed(User.UserAccessFlag.SavingsTransfers) Then
             UltraExplorerBar1.Groups("Transactions").Items("Savings Transfer").Visible = False
         End If
 
@@ -246,7 +246,7 @@ Partial Public Class ucInmate
             UltraExplorerBar1.Groups("Bond Tasks").Items("View Bond").Visible = False
             UltraExplorerBar1.Groups("Bond Tasks").Items("Print Bond").Visible = False
         End If
-        If Not objCurrentUser.IsAllowed(User.UserAccessFlag.BondPay) Then
+        If Not objCurrentUser.IsAllowed(User.UserAccessFlag.BondPayments) Then
             UltraExplorerBar1.Groups("Bond Tasks").Items("Pay Off Bond").Visible = False
             UltraExplorerBar1.Groups("Bond Tasks").Items("Bond Payment").Visible = False
             UltraExplorerBar1.Groups("Bond Tasks").Items("Bondsman Pay").Visible = False
@@ -406,7 +406,7 @@ Partial Public Class ucInmate
                 End Try
             End With
         Else
-            dsLocations = FinancialEntityList.DBLoadDS(FinancialEntityList.DBLoadEnum.UniqueLevel1, 0, 0, 0)
+            dsLocations = FinancialEntityList.DBLoadDS(FinancialEntityList.DBLoadEnum.Location1, 0, 0, 0)
             cmbLocation1.Items.Clear()
             For Each dr In dsLocations.Tables(0).Rows
                 lngFacilityItem = New Infragistics.Win.ValueListItem
@@ -442,7 +442,7 @@ Partial Public Class ucInmate
             cmbLocation2.Items.Clear()
             ' The list depends on cmbLocation1.Text, so level 1 must be filled and chosen first. A
             ' blank level 1 gives whatever DBLoadDS returns for an empty parent.
-            dsLocations = FinancialEntityList.DBLoadDS(FinancialEntityList.DBLoadEnum.UniqueLevel2, EscapeQuotes(cmbLocation1.Text), 0, 0)
+            dsLocations = FinancialEntityList.DBLoadDS(FinancialEntityList.DBLoadEnum.Location2By1, EscapeQuotes(cmbLocation1.Text), 0, 0)
             For Each dr In dsLocations.Tables(0).Rows
                 lngFacilityItem = New Infragistics.Win.ValueListItem
                 lngFacilityItem.DisplayText = CStr(dr("Location2"))
@@ -475,7 +475,7 @@ Partial Public Class ucInmate
             cmbLocation3.Items.Clear()
             ' Parent texts are passed through EscapeQuotes. Levels 1 and 2 must both be filled
             ' first.
-            dsLocations = FinancialEntityList.DBLoadDS(FinancialEntityList.DBLoadEnum.UniqueLevel3, EscapeQuotes(cmbLocation1.Text), EscapeQuotes(cmbLocation2.Text), 0) 'added Quotes for translation
+            dsLocations = FinancialEntityList.DBLoadDS(FinancialEntityList.DBLoadEnum.Location3By2, EscapeQuotes(cmbLocation1.Text), EscapeQuotes(cmbLocation2.Text), 0) 'added Quotes for translation
 
             For Each dr In dsLocations.Tables(0).Rows
                 lngFacilityItem = New Infragistics.Win.ValueListItem
@@ -509,7 +509,7 @@ Partial Public Class ucInmate
             cmbLocation4.Items.Clear()
             ' This filters by all three levels above, so their lists must already be filled and
             ' chosen.
-            dsLocations = FinancialEntityList.DBLoadDS(FinancialEntityList.DBLoadEnum.UniqueLevel4, EscapeQuotes(cmbLocation1.Text), EscapeQuotes(cmbLocation2.Text), EscapeQuotes(cmbLocation3.Text)) 'added Quotes for translation
+            dsLocations = FinancialEntityList.DBLoadDS(FinancialEntityList.DBLoadEnum.Location4By3, EscapeQuotes(cmbLocation1.Text), EscapeQuotes(cmbLocation2.Text), EscapeQuotes(cmbLocation3.Text)) 'added Quotes for translation
             For Each dr In dsLocations.Tables(0).Rows
                 lngFacilityItem = New Infragistics.Win.ValueListItem
                 lngFacilityItem.DisplayText = CStr(dr("Location4"))

@@ -66,7 +66,7 @@ Partial Public Class ucInmate
                         UltraExplorerBar1.Groups("Common Tasks").Items("PreBookingDetails").Visible = False
                     End If
                     If Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CanFixTransaction) Then UltraExplorerBar1.Groups("Common Tasks").Items("FixTransaction").Visible = False Else UltraExplorerBar1.Groups("Common Tasks").Items("FixTransaction").Visible = True
-                    If Not (GlobalSettings.UserOptions.EnableHoldInterface = True AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CanReleaseHolds)) Then UltraExplorerBar1.Groups("Common Tasks").Items("Release Hold").Visible = False Else UltraExplorerBar1.Groups("Common Tasks").Items("Release Hold").Visible = True
+                    If Not (GlobalSettings.UserOptions.EnableHoldInterface = True AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.RemoveHolds)) Then UltraExplorerBar1.Groups("Common Tasks").Items("Release Hold").Visible = False Else UltraExplorerBar1.Groups("Common Tasks").Items("Release Hold").Visible = True
                     UltraExplorerBar1.Groups("Common Tasks").Items("Release All Holds").Visible = False
                     If GlobalSettings.UserOptions.PrintOptions.PrintWindowReceipt Then UltraExplorerBar1.Groups("Common Tasks").Items("Window Receipt").Visible = True Else UltraExplorerBar1.Groups("Common Tasks").Items("Window Receipt").Visible = False
                     ' Skips loading data while the control is hosted in the designer.
@@ -90,7 +90,7 @@ Partial Public Class ucInmate
                 UltraExplorerBar1.Groups("Debt Tasks").Expanded = True
                 ' Pay With Hold needs the hold interface plus the place-holds, release-holds and
                 ' debt-payment rights all together.
-                If GlobalSettings.UserOptions.EnableHoldInterface = True AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CanPlaceHolds) AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CanReleaseHolds) AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.DebtPayments) Then UltraExplorerBar1.Groups("Debt Tasks").Items("Pay With Hold").Visible = True Else UltraExplorerBar1.Groups("Debt Tasks").Items("Pay With Hold").Visible = False
+                If GlobalSettings.UserOptions.EnableHoldInterface = True AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CreateHolds) AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.RemoveHolds) AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.DebtPayments) Then UltraExplorerBar1.Groups("Debt Tasks").Items("Pay With Hold").Visible = True Else UltraExplorerBar1.Groups("Debt Tasks").Items("Pay With Hold").Visible = False
                 UltraExplorerBar1.Groups("Debt Tasks").Items("Payment").Visible = True
                 UltraExplorerBar1.Groups("Debt Tasks").Items("Writeoff").Visible = True
                 UltraExplorerBar1.Groups("Debt Tasks").Items("SendToCollection").Visible = True
@@ -148,7 +148,7 @@ Partial Public Class ucInmate
                 UltraExplorerBar1.Groups("Common Tasks").Items("Export Deposit").Visible = False
                 ' Only the release right is checked here. The hold-interface setting limits
                 ' Release Hold on the Transactions tab only.
-                If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CanReleaseHolds) = False Then
+                If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.RemoveHolds) = False Then
                     UltraExplorerBar1.Groups("Common Tasks").Items("Release Hold").Visible = False
                     UltraExplorerBar1.Groups("Common Tasks").Items("Release All Holds").Visible = False
                 Else

@@ -175,7 +175,7 @@ Partial Public Class ucInmate
                                 ' The property list is loaded up front for the property step. It
                                 ' holds every item, including the card groups that are filtered
                                 ' out later.
-                                proplist.DBFind(True, ResidentPropertyList.DBFindEnum.InmateID, _Inmate.EntityID, 0, 0)
+                                proplist.DBFind(True, ResidentPropertyList.DBFindEnum.ByEntityID, _Inmate.EntityID, 0, 0)
 
                                 If Globals.GlobalSettings.UserOptions.RequirePayrollBeforeRelease Then
 
@@ -703,7 +703,7 @@ Partial Public Class ucInmate
                             Else
                                 ' The hold's bank account must be in the user's BankAccounts list;
                                 ' otherwise the user is told to find someone with access.
-                                If Globals.GlobalSettings.BankAccounts.Find(BankAccountList.FindEnum.BankAccountID, gridHolds.Selected.Rows(0).Cells("BankAccountID").Value) IsNot Nothing Then
+                                If Globals.GlobalSettings.BankAccounts.Find(BankAccountList.FindEnum.ByID, gridHolds.Selected.Rows(0).Cells("BankAccountID").Value) IsNot Nothing Then
                                     FixHold()
                                 Else
                                     MessageBox.Show("You do not have access to the bank account this hold is created on.  Contact someone with access or an administrator to remove this hold.", "Lockdown")
@@ -1778,10 +1778,10 @@ Partial Public Class ucInmate
                                 ' including when no group is set.
                                 If lblView.Text = ViewActivePropertyMenu Then
                                     _ResidentPropertyList = New ResidentPropertyList()
-                                    _ResidentPropertyList.DBFind(True, ResidentPropertyList.DBFindEnum.InmateID, _Inmate.EntityID, 0, 0)
+                                    _ResidentPropertyList.DBFind(True, ResidentPropertyList.DBFindEnum.ByEntityID, _Inmate.EntityID, 0, 0)
                                 ElseIf lblView.Text.Substring(6) = grp.GroupName.Trim Then
                                     _ResidentPropertyList = New ResidentPropertyList()
-                                    _ResidentPropertyList.DBFind(True, ResidentPropertyList.DBFindEnum.GroupIDAndInmateID, grp.PropertyGroupID, _Inmate.EntityID, 0)
+                                    _ResidentPropertyList.DBFind(True, ResidentPropertyList.DBFindEnum.ByGroupAndEntityID, grp.PropertyGroupID, _Inmate.EntityID, 0)
                                 End If
 
                             End If
@@ -1890,7 +1890,7 @@ Partial Public Class ucInmate
                             ' With the USGS library, the dialog opens only if the resident has a
                             ' work release card list. Other libraries open the dialog directly.
                             Dim cards As New ResidentPropertyList
-                            cards.DBFind(True, ResidentPropertyList.DBFindEnum.GroupIDAndInmateID, Globals.GlobalSettings.UserOptions.WorkReleaseDebitCardPropertyGroupID, _Inmate.EntityID, 0)
+                            cards.DBFind(True, ResidentPropertyList.DBFindEnum.ByGroupAndEntityID, Globals.GlobalSettings.UserOptions.WorkReleaseDebitCardPropertyGroupID, _Inmate.EntityID, 0)
                             If cards.Count > 0 Then
                                 moneyxferdlg.WRProperty = cards
                                 moneyxferdlg.ShowDialog()

@@ -225,7 +225,7 @@ Partial Public Class ucInmate
     Private Sub picEditID_Click(sender As System.Object, e As System.EventArgs) Handles picEditID.Click
         ' Editing IDs needs the EditInmateIDs permission. The option picks a text editor when IDs
         ' may be non-numeric, otherwise the numeric editor.
-        If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.EditInmateIDs) = True Then
+        If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ResidentIDEditing) = True Then
             If Globals.GlobalSettings.UserOptions.ResidentIDAllowNonnumeric = True Then
                 txtID.Visible = True
                 txtID.BringToFront()

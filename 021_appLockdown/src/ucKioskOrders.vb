@@ -138,7 +138,7 @@ Public Class ucKioskOrders
         Dim pid As Long
         ' With an empty entry the order is left unchanged and the keypad just closes.
         If txtQty.Text.Length > 0 Then
-            resSetQuantity = _PreorderList.AddPreorder(libLockdown.Globals.GlobalSettings.SiteProducts.Find(libLockdown.ProductList.FindEnum.ByProductOrderCode, _Product.OrderCode), _
+            resSetQuantity = _PreorderList.AddPreorder(libLockdown.Globals.GlobalSettings.SiteProducts.Find(libLockdown.ProductList.FindEnum.ByOrderCode, _Product.OrderCode), _
                                                                     _Resident, _
                                                                     _SaleEntity, _
                                                                     CStr(_Product.OrderCode), _
@@ -409,7 +409,7 @@ Public Class ucKioskOrders
             If UltraGrid1.Selected.Rows.Count > 0 Then
                 ' This looks the product up in AllProducts by its order code. cmdEnter_Click looks
                 ' it up again in SiteProducts.
-                tProduct = libLockdown.Globals.GlobalSettings.AllProducts.Find(libLockdown.ProductList.FindEnum.ByProductOrderCode, UltraGrid1.Selected.Rows(0).Cells("ProductOrderCode").Value)
+                tProduct = libLockdown.Globals.GlobalSettings.AllProducts.Find(libLockdown.ProductList.FindEnum.ByOrderCode, UltraGrid1.Selected.Rows(0).Cells("ProductOrderCode").Value)
 
                 If tProduct IsNot Nothing Then
                     _Product = tProduct
@@ -441,7 +441,7 @@ Public Class ucKioskOrders
     Private Sub cmdRemoveGridItem_Click(sender As Object, e As EventArgs) Handles cmdRemoveGridItem.Click
         ' Nothing happens when no row is selected.
         If UltraGrid1.Selected.Rows.Count > 0 Then
-            Dim tProduct = libLockdown.Globals.GlobalSettings.AllProducts.Find(libLockdown.ProductList.FindEnum.ByProductOrderCode, UltraGrid1.Selected.Rows(0).Cells("ProductOrderCode").Value)
+            Dim tProduct = libLockdown.Globals.GlobalSettings.AllProducts.Find(libLockdown.ProductList.FindEnum.ByOrderCode, UltraGrid1.Selected.Rows(0).Cells("ProductOrderCode").Value)
             If tProduct IsNot Nothing Then
                 _Product = tProduct
             End If

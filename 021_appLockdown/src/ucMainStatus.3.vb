@@ -40,7 +40,7 @@ Partial Public Class ucMainStatus
 
     Private Sub VerifyCashDrawerAccess()
         Dim oCashDrawerList As New CashDrawerList
-        oCashDrawerList.DBFind(CashDrawerList.DBFindEnum.DBFind_CashDrawerID, Globals.GlobalSettings.CashDrawer.CashDrawerID, False)
+        oCashDrawerList.DBFind(CashDrawerList.DBFindEnum.ByID, Globals.GlobalSettings.CashDrawer.CashDrawerID, False)
         If oCashDrawerList.Count = 0 Then
 
         End If

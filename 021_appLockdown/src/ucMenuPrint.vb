@@ -384,12 +384,12 @@ Public Class ucMenuPrint
                 ' Index 0 is the "None" entry, whose DataValue is 0. Every later entry holds a
                 ' Restriction object, which is why RestrictionID can be read from it.
                 If cmbRestrictions.SelectedIndex > 0 Then
-                    lstRestrict.dbfind(RestrictionList.DBFindEnum.dbfindByRestrictionID, cmbRestrictions.SelectedItem.DataValue.RestrictionID)
+                    lstRestrict.dbfind(RestrictionList.DBFindEnum.ByID, cmbRestrictions.SelectedItem.DataValue.RestrictionID)
                 End If
                 ' With no restriction chosen, or none found, every resident by package is printed
                 ' instead of a filtered set.
                 If lstRestrict.Count > 0 Then
-                    lstCustomers.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.dbfindResidentsByPackage, FinancialEntity.EntityGroupEnum.Customer, 0, 0, lstRestrict, clDatabase.SearchParameterGroup.LogicalOperationEnum.lopAnd)
+                    lstCustomers.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.dbfindResidentsByPackage, FinancialEntity.EntityGroupEnum.Customer, 0, 0, lstRestrict, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
                 Else
                     lstCustomers.DBFind(True, FinancialEntityList.DBFindEnum.dbfindResidentsByPackage, FinancialEntity.EntityGroupEnum.Customer)
                 End If

@@ -82,7 +82,7 @@ Public Class ucOrderList
 
             End If
 
-            Invoices.DBFind(InvoiceList.DBFindEnum.ByCustomerSite, _DisplayEntity.EntityID)
+            Invoices.DBFind(InvoiceList.DBFindEnum.AllByCustomerSiteID, _DisplayEntity.EntityID)
             ' All details for the resident are loaded once, and each row filters them by
             ' InvoiceID.
             InvoiceDetails.DBFind(True, InvoiceDetailList.DBFindEnum.RestrictionExists, _DisplayEntity.EntityID)

@@ -208,7 +208,7 @@ Partial Class ucOrders
         FinancialEntity1.DriversLicense = ""
         FinancialEntity1.EMType = ""
         FinancialEntity1.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Unspecified
-        FinancialEntity1.EthnicCode = libLockdown.FinancialEntity.EthnicGroupEnum.egUnknown
+        FinancialEntity1.EthnicCode = libLockdown.FinancialEntity.EthnicGroupEnum.Unspecified
         FinancialEntity1.EthnicCodeInt = 0
         FinancialEntity1.FederalID = ""
         FinancialEntity1.FirstName = ""
@@ -247,7 +247,7 @@ Partial Class ucOrders
         FinancialEntity1.Race = ""
         FinancialEntity1.ReleaseDisposition = ""
         FinancialEntity1.ResidentIDString = "0"
-        FinancialEntity1.ResidentSubGroup = libLockdown.FinancialEntity.ResidentSubGroups.rsgNone
+        FinancialEntity1.ResidentSubGroup = libLockdown.FinancialEntity.ResidentSubGroups.None
         FinancialEntity1.SalesTaxInPrice = False
         FinancialEntity1.SalesTaxPercent = 0R
         FinancialEntity1.SalesTaxRate = 0

@@ -138,7 +138,7 @@ Public Class ucOrders
         nmCode.Focus()
         ' The UPC list is loaded once here. Barcode lookups in nmCode_KeyPress search only this
         ' list.
-        _UPCs.DBFind(ProductUPCList.DBFindEnum.dbfProductByUPC, 0)
+        _UPCs.DBFind(ProductUPCList.DBFindEnum.ByUPC, 0)
         _ResidentPrices = _Resident.GetResidentPrices(_CustomerSite)
         _InventoryProducts = _Inventory.GetInventoryProducts
 
@@ -160,7 +160,7 @@ Public Class ucOrders
         _AmountRestriction = srs.Item(0)
 
 
-        _AmountLimits.DBFind(RestrictionLimitList.DBFindEnum.dbfByRestriction, _AmountRestriction.RestrictionID)
+        _AmountLimits.DBFind(RestrictionLimitList.DBFindEnum.ByRestrictionID, _AmountRestriction.RestrictionID)
         Dim Member As RestrictionLimit
         Member = _AmountLimits.Find(RestrictionLimitList.FindEnum.dbfByLimitType, RestrictionLimit.RestrictionLimitType.rlTypeAmount)
         ' Restricted purchases are read from the start of the amount limit's period up to now.
@@ -327,7 +327,7 @@ Public Class ucOrders
     Private Sub SavePreorder(ByVal Code As String, ByVal AddToExisting As Boolean)
         Dim Result As SetQuantityResponse
         Dim PreorderedProdID As Long
-        Result = _PreorderList.AddPreorder(GlobalSettings.SiteProducts.Find(ProductList.FindEnum.dbfProductByCode, Code), _
+        Result = _PreorderList.AddPreorder(GlobalSettings.SiteProducts.Find(ProductList.FindEnum.ByOrderCode, Code), _
                                            _Resident, _SaleEntity, Code, CInt(nmQty.Text), PreorderedProdID, 0, AddToExisting, _
                                            _ResidentPrices, _CustomerSite, True, _InventoryProducts)
         LoadPreOrderGrid()
@@ -398,7 +398,7 @@ Public Class ucOrders
         If e.KeyChar = Chr(13) Then
             If nmCode.Text.Trim.Length > 0 Then
                 Dim Obj As Object
-                Obj = _UPCs.Find(ProductUPCList.FindEnum.dbfByProductUPC, nmCode.Text.Trim)
+                Obj = _UPCs.Find(ProductUPCList.FindEnum.ByUPC, nmCode.Text.Trim)
 
                 ' The entry is compared to ProductOrderCodeMax as a number. Above the max with a
                 ' matching UPC, it is treated as a scanned barcode and added at once. At or below
@@ -406,7 +406,7 @@ Public Class ucOrders
                 ' with no UPC match, it is rejected.
                 If nmCode.Text > GlobalSettings.UserOptions.ProductOrderCodeMax AndAlso Not Obj Is Nothing Then
                     Dim prod As Product
-                    prod = GlobalSettings.SiteProducts.Find(ProductList.FindEnum.dbfProductByID, DirectCast(Obj, ProductUPC).ProductID)
+                    prod = GlobalSettings.SiteProducts.Find(ProductList.FindEnum.ByProductID, DirectCast(Obj, ProductUPC).ProductID)
                     ' A scan with an empty quantity counts as one unit. SavePreorder runs CInt on
                     ' this text, which would fail on an empty string.
                     If nmQty.Text = "" Then

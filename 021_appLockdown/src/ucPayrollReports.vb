@@ -85,7 +85,7 @@ Public Class ucPayrollReports
                 ' grades by level within each job, then entities by name and SSNString. Each
                 ' assignment gets a running number starting at 0, and the final copy sorts on that
                 ' number.
-                If Not UserOptions.ShowUnpaidPayrollSavings Then
+                If Not GlobalSettings.UserOptions.ShowUnpaidPayrollSavings Then
                     ' taAssignments is emptied here so it holds only the ordered result.
                     taAssignments = New JobAssignmentsList
                     Dim oJobsSorted As New ResidentWorkerJobList     'Sorted list of jobs
@@ -114,8 +114,8 @@ Public Class ucPayrollReports
                     oJobsByID.CopyInto(oJobsSorted.BaseDataset, "", "Name ASC", DataViewRowState.CurrentRows) 'We need to order the jobs, so they print in that order
 
                     'Order the paygrades by level
-                    oPayGradesByJobID.DBFind(True, JobPayGradesList.DBFindEnum.FindFromJobPayGradeIDList, assignments.BuildJobPayGradeIDListString)
-                    If UserOptions.ReversePaygradeLevels Then
+                    oPayGradesByJobID.DBFind(True, JobPayGradesList.DBFindEnum.PayGradeIDList, assignments.BuildJobPayGradeIDListString)
+                    If GlobalSettings.UserOptions.ReversePaygradeLevels Then
                         oPayGradesByJobID.CopyInto(oSortedPaygrades.BaseDataset, "", "JobID ASC, GradeLevel DESC, Name ASC", DataViewRowState.CurrentRows)
                     Else
                         oPayGradesByJobID.CopyInto(oSortedPaygrades.BaseDataset, "", "JobID ASC, GradeLevel ASC, Name ASC", DataViewRowState.CurrentRows)
@@ -141,7 +141,7 @@ Public Class ucPayrollReports
                                 For Each ocwAssignments In assignments
                                     ' An assignment already added keeps its first number and is
                                     ' not added again, so it appears once.
-                                    Dim jaExisting As JobAssignment = taAssignments.Find(JobAssignmentsList.FindEnum.FindByID, ocwAssignments.JobAssignmentID)
+                                    Dim jaExisting As JobAssignment = taAssignments.Find(JobAssignmentsList.FindEnum.ByJobAssignmentID, ocwAssignments.JobAssignmentID)
                                     If jaExisting Is Nothing Then
                                         ' TerminateUserID carries the running number, e.g. 0, 1, 2
                                         ' for the first three assignments. This is the column the
@@ -192,7 +192,7 @@ Public Class ucPayrollReports
         dtStartDate.Value = Today()
         dtEndDate.Value = MaxDayDate(Today)
 
-        If UserOptions.PayrollMethod = Transaction.PayrollType.Prisontrak Then
+        If GlobalSettings.UserOptions.PayrollMethod = Transaction.PayrollType.Prisontrak Then
             chkPayStub.Visible = True
             chkPayStubByHousing.Visible = True
         Else
@@ -206,7 +206,7 @@ Public Class ucPayrollReports
         LoadYearCombo(cmbYear, 2000, Now.Year - 2000 + 1)
         LoadLocation1Combo()
 
-        If UserOptions.PayrollMethod = Transaction.PayrollType.Prisontrak Then
+        If GlobalSettings.UserOptions.PayrollMethod = Transaction.PayrollType.Prisontrak Then
             ' In this mode the date pickers are hidden but still supply the period, set from month
             ' and year.
             dtStartDate.Visible = False
@@ -222,7 +222,7 @@ Public Class ucPayrollReports
             cmbYear.SelectedIndex = cmbYear.Items.Count - 1
         End If
 
-        If UserOptions.PayrollMethod = Transaction.PayrollType.Prisontrak OrElse (UserOptions.PayrollMethod = Transaction.PayrollType.PosseTrakUSM AndAlso (UserOptions.PagePerPayGrade OrElse UserOptions.PayrollDeductionFormat = FinancialEntity.PayrollDeductionFormat.UnifiedAccount)) Then
+        If GlobalSettings.UserOptions.PayrollMethod = Transaction.PayrollType.Prisontrak OrElse (GlobalSettings.UserOptions.PayrollMethod = Transaction.PayrollType.PosseTrakUSM AndAlso (GlobalSettings.UserOptions.PagePerPayGrade OrElse GlobalSettings.UserOptions.PayrollDeductionFormat = FinancialEntity.PayrollDeductionFormat.UnifiedAccount)) Then
             chkPayReport.Visible = True
             lblPickJobs.Visible = True
         Else
@@ -230,7 +230,7 @@ Public Class ucPayrollReports
             lblPickJobs.Visible = False
         End If
 
-        If UserOptions.PayrollMethod = Transaction.PayrollType.PosseTrakUSM Then
+        If GlobalSettings.UserOptions.PayrollMethod = Transaction.PayrollType.PosseTrakUSM Then
             chkPayrollDetailsByInmate.Visible = True
             lblPickJobsByInmate.Visible = True
         Else
@@ -238,7 +238,7 @@ Public Class ucPayrollReports
             lblPickJobsByInmate.Visible = False
         End If
 
-        If UserOptions.PayrollMethod = Transaction.PayrollType.PosseTrakUSM AndAlso UserOptions.JobAssignmentByBarcodeEnable Then
+        If GlobalSettings.UserOptions.PayrollMethod = Transaction.PayrollType.PosseTrakUSM AndAlso GlobalSettings.UserOptions.JobAssignmentByBarcodeEnable Then
             lblPickJobsBarcodes.Visible = True
             chkPayrollJobBarcodes.Visible = True
         Else
@@ -260,7 +260,7 @@ Public Class ucPayrollReports
 
         'Load up values from Financial Entities
         Dim dsEntities As System.Data.DataSet
-        dsEntities = FinancialEntityList.DBLoadDS(FinancialEntityList.DBLoadEnum.DBLoadAll, 0, 0, 0)
+        dsEntities = FinancialEntityList.DBLoadDS(FinancialEntityList.DBLoadEnum.Location1, 0, 0, 0)
 
         Dim dr As System.Data.DataRow
 

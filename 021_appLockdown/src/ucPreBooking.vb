@@ -64,16 +64,16 @@ Public Class ucPreBooking
 
         ' Permission checks only disable buttons and never re-enable them. A control that is
         ' started again keeps whatever was disabled before.
-        If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.AllowEditPreBookings) Then
+        If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.PreBooking) Then
             cmdNew.Enabled = False
             cmdAddFunds.Enabled = False
         End If
 
-        If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.AllowVoidPreBookings) Then
+        If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.PreBookingVoid) Then
             cmdVoid.Enabled = False
         End If
 
-        If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.AllowDisbursePreBookings) Then
+        If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.PreBookingDisburse) Then
             cmdDisburse.Enabled = False
         End If
         If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.AllowResidentFundTransfer) Then
@@ -134,7 +134,7 @@ Public Class ucPreBooking
 
     Private Sub gridPreBookings_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles gridPreBookings.DoubleClick
         If gridPreBookings.Selected.Rows.Count > 0 Then
-            If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.AllowEditPreBookings) Then
+            If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.PreBooking) Then
                 Dim PreBookingEdit As New frmPreBookingEdit
                 ' The designer hides the PreBookingID column, but it is still the key used to find
                 ' the entry. Without AllowEditPreBookings, a double-click does nothing.
@@ -149,7 +149,7 @@ Public Class ucPreBooking
         Dim ImmediateCollect As Boolean = False
         If Globals.GlobalSettings.UserOptions.EnableBookingKiosk Then
             Dim kdrawers As New CashDrawerList
-            kdrawers.DBFind(CashDrawerList.DBFindEnum.FindByCashDrawerID, Globals.GlobalSettings.UserOptions.KioskCashDrawer)
+            kdrawers.DBFind(CashDrawerList.DBFindEnum.ByID, Globals.GlobalSettings.UserOptions.KioskCashDrawer)
             If kdrawers.Count > 0 Then
                 If kdrawers(0).BookingKioskStatus = CashDrawer.BookingKioskStatuses.Active Then
                     ' Immediate collection needs all of these: the kiosk is enabled, the kiosk

@@ -17,7 +17,7 @@ Public Class ucPropertyGroups
     End Sub
 
     Public Sub Start()
-        _PropertyGroups.DBFind(PropertyGroupList.DBFindEnum.ActiveGroupsOnly, 0)
+        _PropertyGroups.DBFind(PropertyGroupList.DBFindEnum.AllActive, 0)
 
         ' Only New and Delete are hidden for users without CanEditSecurity. Double-click editing
         ' is not gated here.
@@ -100,7 +100,7 @@ Public Class ucPropertyGroups
                 apg.DBUpdate(Nothing)
                 'Re-instantiate _PropertyGroups so that the deleted item is no longer shown in the grid
                 _PropertyGroups = New PropertyGroupList
-                _PropertyGroups.DBFind(PropertyGroupList.DBFindEnum.ActiveGroupsOnly, 0)
+                _PropertyGroups.DBFind(PropertyGroupList.DBFindEnum.AllActive, 0)
             End If
         End If
         ' This runs on every path, including Cancel and failed validation, so the grid is always
@@ -124,7 +124,7 @@ Public Class ucPropertyGroups
         If pg IsNot Nothing Then
             'Check if anything in the Property In Room table references the group
             Dim apl As New ResidentPropertyList()
-            apl.DBFind(True, ResidentPropertyList.DBFindEnum.BydbKeyPropertyGroupID, pg.PropertyGroupID, 0, 0)
+            apl.DBFind(True, ResidentPropertyList.DBFindEnum.ByGroupID, pg.PropertyGroupID, 0, 0)
 
             If apl.Count > 0 Then
                 MessageBox.Show("Cannot delete the group.  This group has active items.", "Delete Group", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -134,10 +134,10 @@ Public Class ucPropertyGroups
 
         'Determine if any products are tied to the property group
         Dim iplDeleteCheck As New InventoryProductList
-        iplDeleteCheck.DBFind(True, InventoryProductList.DBFindEnum.ByPropertyGroupID, gridProperty.Selected.Rows(0).Cells("PropertyGroupID").Value)
+        iplDeleteCheck.DBFind(True, InventoryProductList.DBFindEnum.AllByPropertyGroupID, gridProperty.Selected.Rows(0).Cells("PropertyGroupID").Value)
         If iplDeleteCheck.Count > 0 Then
             Dim plDeleteCheck As New ProductList
-            plDeleteCheck.DBFind(True, ProductList.DBFindEnum.ByProductList, iplDeleteCheck.BuildProductIDList())
+            plDeleteCheck.DBFind(True, ProductList.DBFindEnum.ProductIDList, iplDeleteCheck.BuildProductIDList())
             ' Deletion is blocked only when matching products are found, not merely when inventory
             ' product rows exist.
             If plDeleteCheck.Count > 0 Then
@@ -161,7 +161,7 @@ Public Class ucPropertyGroups
         If rrl.Count > 0 Then
             Dim rIDList As New RestrictionList
             For Each rr As RestrictionRule In rrl
-                rIDList.dbfind(False, RestrictionList.DBFindEnum.ByRestrictionID, rr.RestrictionID)
+                rIDList.dbfind(False, RestrictionList.DBFindEnum.ByID, rr.RestrictionID)
 
             Next
             Dim sRestrictions As String = ""
@@ -236,7 +236,7 @@ Public Class ucPropertyGroups
             oPropertyEditScreen.ShowDialog(_PropertyGroups)
             ' The list is reloaded whatever the dialog result, and the previous row is reselected
             ' by ID. An ID of 0 reselects nothing.
-            _PropertyGroups.DBFind(PropertyGroupList.DBFindEnum.ActiveGroupsOnly, 0)
+            _PropertyGroups.DBFind(PropertyGroupList.DBFindEnum.AllActive, 0)
 
             DisplayPropertyGroups(intSelectedPropertyGroupID)
 

@@ -20,7 +20,7 @@ Public Class ucPropertyReports
 
         LoadInventoryLocationCombo(cmbInventoryLocation)
 
-        _PropertyGroups.DBFind(PropertyGroupList.DBFindEnum.ActiveOnly, 0)
+        _PropertyGroups.DBFind(PropertyGroupList.DBFindEnum.AllActive, 0)
         ' "All" must stay first with a Nothing value, because RunReports treats index 0 as no
         ' group.
         cmbGroups.Items.Add(Nothing, "All")

@@ -434,7 +434,7 @@ Public Class ucPurchaseOrder
 
                 Select Case Globals.GlobalSettings.UserOptions.POExportFormat("")
 
-                    Case libLockdown.TFFileIOBase.POExportFormats.Default
+                    Case libLockdown.TFFileIOBase.POExportFormats.Standard
 
                         t.Export()
 

@@ -478,7 +478,7 @@ Public Class ucPurchaseOrderEdit
                                     pex.SharedDocumentFileName = Path.Combine("[SiteFolder]", _Vendor.Name & trans.Reference & ".csv")
                                     pex.PurchaseOrderID = trans.TransactionID
                                     pex.ExportPO()
-                                Case TFFileIOBase.POExportFormats.UnionSupply
+                                Case TFFileIOBase.POExportFormats.Union
                                     Dim pex As New clUnionPOExport()
                                     pex.FileName = Path.Combine(GlobalSettings.StationConfig.SiteFolder, "TX_SO" & trans.Reference & ".csv")
                                     pex.SharedDocumentFileName = Path.Combine("[SiteFolder]", "TX_SO" & trans.Reference & ".csv")

@@ -139,7 +139,7 @@ Public Class ucRecurringJobAssignment
     Public Sub cmdSave_Click(sender As Object, e As EventArgs) Handles cmdSave.Click
         ' Only the pay grade is written back. Rows with no matching assignment are skipped.
         For Each row As Infragistics.Win.UltraWinGrid.UltraGridRow In gridAssignments.Rows
-            _JobAssignment = _JobAssignmentDisplay.Find(JobAssignmentsList.FindEnum.findBy_ID, row.Cells("JobAssignmentID").Value)
+            _JobAssignment = _JobAssignmentDisplay.Find(JobAssignmentsList.FindEnum.ByJobAssignmentID, row.Cells("JobAssignmentID").Value)
             If _JobAssignment IsNot Nothing Then
                 _JobAssignment.JobPayGradeID = row.Cells("JobPayGradeID").Value
                 _JobAssignment.DBUpdate(Nothing)
@@ -177,7 +177,7 @@ Public Class ucRecurringJobAssignment
 
     Public Sub cmdRemove_click(sender As Object, e As EventArgs) Handles cmdRemove.Click
         For Each r As Infragistics.Win.UltraWinGrid.UltraGridRow In gridAssignments.Selected.Rows
-            Dim assignment As JobAssignment = _JobAssignmentDisplay.Find(JobAssignmentsList.FindEnum.findBy_ID, r.Cells("JobAssignmentID").Value)
+            Dim assignment As JobAssignment = _JobAssignmentDisplay.Find(JobAssignmentsList.FindEnum.ByJobAssignmentID, r.Cells("JobAssignmentID").Value)
             If assignment IsNot Nothing Then
                 ' Removal goes to the database right away and does not wait for Save.
                 assignment.Terminate()

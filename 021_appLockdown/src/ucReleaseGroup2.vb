@@ -29,7 +29,7 @@ Public Class ucReleaseGroup2
         Me.UcCheck1.PrintCheck = GlobalSettings.UserOptions.CheckPrintDefault("") Or GlobalSettings.UserOptions.PrintCheckByDefault("")
 
         ' Checks are drawn on the bank account of the current cash drawer.
-        Me.UcCheck1.BankAccount = GlobalSettings.BankAccounts.Find(BankAccountList.FindEnum.BankAccountID, GlobalSettings.CashDrawer.BankAccountID)
+        Me.UcCheck1.BankAccount = GlobalSettings.BankAccounts.Find(BankAccountList.FindEnum.ByID, GlobalSettings.CashDrawer.BankAccountID)
         Me.UcCheck1.Start()
 
         ' Index 0 is Check, following the designer item order.
@@ -45,7 +45,7 @@ Public Class ucReleaseGroup2
 
         Dim CDList As New CashDrawerList()
 
-        CDList.DBFind(CashDrawerList.DBFindEnum.CashDrawerID, GlobalSettings.UserOptions.SavingsCashDrawerID(""))
+        CDList.DBFind(CashDrawerList.DBFindEnum.ByID, GlobalSettings.UserOptions.SavingsCashDrawerID(""))
 
         If CDList.Count > 0 Then
             _SavingsCashDrawer = CDList(0)
@@ -305,7 +305,7 @@ Public Class ucReleaseGroup2
                         ' and None always pass False. For checks, Disburse is True only when
                         ' agency select or address entry is enabled.
                         If optDisburse.CheckedItem.DataValue = "Check" Then
-                            GRR = FinancialEntity.ResidentGroupReleaseType.Check
+                            GRR = FinancialEntity.ResidentGroupReleaseType.CheckDisburse
                             Comment = UcCheck1.Comment
 
                             'If we are letting them enter addresses, then go ahead and disburse.
@@ -314,14 +314,14 @@ Public Class ucReleaseGroup2
                             cIgnoreDebt = UcCheck1.IgnoreDebt
 
                         ElseIf optDisburse.CheckedItem.DataValue = "Cash" Then
-                            GRR = FinancialEntity.ResidentGroupReleaseType.Cash
+                            GRR = FinancialEntity.ResidentGroupReleaseType.CashDisburse
                             Comment = UcAdd1.Comment
                             cIgnoreDebt = UcAdd1.IgnoreDebt
                         ElseIf optDisburse.CheckedItem.DataValue = "ACH" Then
-                            GRR = FinancialEntity.ResidentGroupReleaseType.ACH
+                            GRR = FinancialEntity.ResidentGroupReleaseType.ACHDisburse
                             Comment = UcAdd1.Comment
                         Else
-                            GRR = FinancialEntity.ResidentGroupReleaseType.None
+                            GRR = FinancialEntity.ResidentGroupReleaseType.NoDisburse
                             Comment = txtComment.Text
                         End If
 
@@ -353,10 +353,10 @@ Public Class ucReleaseGroup2
                             ' The transaction IDs start at 0 and are only filled by the release
                             ' call, so 0 means there is nothing of that kind to print. Both prints
                             ' also need the Check option and the check control's print box.
-                            If idTransactionCheck > 0 AndAlso GRR = FinancialEntity.ResidentGroupReleaseType.Check And Me.UcCheck1.PrintCheck Then
+                            If idTransactionCheck > 0 AndAlso GRR = FinancialEntity.ResidentGroupReleaseType.CheckDisburse And Me.UcCheck1.PrintCheck Then
                                 PrintCheck(ViewPrintEnum.Print, idTransactionCheck, GlobalSettings.UserOptions.PrintDuplicateCheck(""), True, True)
                             End If
-                            If idTransactionCash > 0 AndAlso GRR = FinancialEntity.ResidentGroupReleaseType.Check And Me.UcCheck1.PrintCheck Then
+                            If idTransactionCash > 0 AndAlso GRR = FinancialEntity.ResidentGroupReleaseType.CheckDisburse And Me.UcCheck1.PrintCheck Then
                                 PrintCheck(ViewPrintEnum.Print, idTransactionCash, GlobalSettings.UserOptions.PrintDuplicateCheck(""), True, True, True)
                             End If
 
@@ -371,7 +371,7 @@ Public Class ucReleaseGroup2
                                     tranList.DBFind(True, TransactionList.DBFindEnum.ParentID, idReleaseTransaction)
 
                                     Dim cdList As New CashDrawerList
-                                    cdList.DBFind(CashDrawerList.DBFindEnum.CashDrawerID, tranList.Item(0).CashDrawerID)
+                                    cdList.DBFind(CashDrawerList.DBFindEnum.ByID, tranList.Item(0).CashDrawerID)
 
                                     If idTransactionCheck > 0 Then RunGroupReleaseReport(ViewPrintEnum.Print, idReleaseTransaction, cdList(0).BankAccountID)
 
@@ -493,10 +493,10 @@ Public Class ucReleaseGroup2
                 ' Users without DisplayAllInmates only see residents matching the primary resident
                 ' restriction. Otherwise the restriction list stays empty.
                 If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.DisplayAllInmates) = False Then
-                    _RestrictionList.dbfind(libLockdown.RestrictionList.DBFindEnum.RestrictionID, GlobalSettings.UserOptions.PrimaryResidentRestriction(""))
+                    _RestrictionList.dbfind(libLockdown.RestrictionList.DBFindEnum.ByID, GlobalSettings.UserOptions.PrimaryResidentRestriction(""))
                 End If
 
-                ResidentList.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.DBFindByEntityTypeAndFirstNameLastName, FinancialEntity.EntityGroupEnum.Resident, Nothing, Nothing, _RestrictionList, clDatabase.SearchParameterGroup.LogicalOperationEnum.OperatorAnd)
+                ResidentList.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.DBFindByEntityTypeAndFirstNameLastName, FinancialEntity.EntityGroupEnum.Resident, Nothing, Nothing, _RestrictionList, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
 
                 For Each ListResident As FinancialEntity In ResidentList
                     If ListResident.GetPrimaryAccountBalance(GlobalSettings.CashDrawer.BankAccountID) > lngMaxBalanceToInclude Then

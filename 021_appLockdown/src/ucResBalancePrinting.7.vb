@@ -217,6 +217,7 @@ Partial Public Class ucResBalancePrinting
             If chkRestrictionAssigns.Checked AndAlso cmbManualRestrictions.SelectedItem IsNot Nothing Then RunRestrictionAssignmentReport(Destination, cmbManualRestrictions.Value)
             If chkDuplicateReport.Checked Then RunDuplicateResidentsReport(Destination)
             If chkResidentReleases.Checked Then RunReleasesReport(Destination, CDate(dtReleaseStart.Value).Date, MaxDayDate(dtReleaseEnd.Value))
+            RunPeriodReports(Destination, BankAccountID)
         Catch ex As Exception
             MsgBoxLog("Error running resident reports", ErrorMsgType.PopupError, "", ex.Message, ex)
         Finally
@@ -225,7 +226,7 @@ Partial Public Class ucResBalancePrinting
     End Sub
 
     ''' <summary>The balance reports share their residents, accounts, limits and the balance date.</summary>
-    Private Sub RunBalancesReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Report As Object, ByVal Title As String, ByVal BankAccountID As Integer, ByVal ByHousing As Boolean, Optional ByVal IndigentsOnly As Boolean = False, Optional ByVal Debt As Boolean = False)
+    Private Sub RunBalancesReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Report As Object, ByVal Title As String, ByVal BankAccountID As Integer, ByVal ByHousing As Boolean, Optional ByVal IndigentsOnly As Boolean = False, Optional ByVal Debt As Boolean = False, Optional ByVal WithBalances As Boolean = False)
         Dim SubTitle As String = PrintedSubTitle() & GetReportBankAccountSubtitle(BankAccountID)
         Dim Residents As FinancialEntityList = GetResidents(SubTitle)
         If ByHousing Then Residents.ActivateFilter("", HousingFilter, DataViewRowState.CurrentRows)
@@ -246,7 +247,7 @@ Partial Public Class ucResBalancePrinting
             Report.DebtRpt = True
             Report.SSNOnDebt = chkDebtSSN.Checked
         End If
-        If TypeOf Report Is rptResidentBalanceLevels Then Report.IsResidentLevelsReport = True
+        If TypeOf Report Is rptResidentBalanceLevels AndAlso Not WithBalances Then Report.IsResidentLevelsReport = True
         If TypeOf Report Is rptResidentBalances OrElse TypeOf Report Is rptResidentBalanceRoster Then Report.EnableSavings = chkSavings.Checked
         Report.Title = Title & If(Report.UseSinceDate, " On " & BalanceDate.ToShortDateString, "")
         Report.SubTitle = SubTitle

@@ -44,7 +44,7 @@ Public Class ucResHousing
             If Globals.GlobalSettings.UserOptions.HousingGridWithPreordersOnly() = True Then
                 Throw New NotImplementedException("Housing grid preorder option is not supported with a primary resident restriction specified.")
             Else
-                Me.Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.FindByRestriction201InmateType, FinancialEntity.EntityGroupEnum.Resident, Nothing, Nothing, Restriction, clDatabase.SearchParameterGroup.LogicalOperationEnum.OperandAnd)
+                Me.Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.FindByRestriction201InmateType, FinancialEntity.EntityGroupEnum.Resident, Nothing, Nothing, Restriction, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
             End If
 
 

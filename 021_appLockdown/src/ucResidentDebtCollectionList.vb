@@ -329,7 +329,7 @@ Public Class ucResidentDebtCollectionList
                                     Dim msg As String = String.Empty
                                     Dim strPrimaryEntityIDs As String = tfs.BuildPrimaryEntityIDList
                                     pmjExporter.FileName = IO.Path.Combine(Globals.GlobalSettings.UserOptions.DebtExportFolder, contentFileName)
-                                    restr.dbfind(RestrictionList.DBFindEnum.RestrictionID, Globals.GlobalSettings.UserOptions.PayMyJailerResidentRestrictionID)
+                                    restr.dbfind(RestrictionList.DBFindEnum.ByID, Globals.GlobalSettings.UserOptions.PayMyJailerResidentRestrictionID)
                                     ' Excluded entities are looked up only when the configured
                                     ' restriction exists. Otherwise the excluded list stays empty.
                                     If restr.Count > 0 Then firmEntitiesExcluded.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.DebtTransferIndividualFirm, strPrimaryEntityIDs, Nothing, Nothing, restr)

@@ -119,7 +119,7 @@ Public Class ucResidentJobEdit
             Dim JobAssignment As New JobAssignmentsList
             ' The assignment is re-read by ID so the dialog edits a fresh copy rather than the
             ' bound row.
-            JobAssignment.DBFind(True, JobAssignmentsList.DBFindEnum.JobAssignmentIDSearch, gridJobs.Selected.Rows(0).Cells("JobAssignmentID").Value, 0)
+            JobAssignment.DBFind(True, JobAssignmentsList.DBFindEnum.ByID, gridJobs.Selected.Rows(0).Cells("JobAssignmentID").Value, 0)
             If JobAssignment.Count > 0 Then
 
                 Dim Edit As New frmJobAssignmentEdit
@@ -141,15 +141,15 @@ Public Class ucResidentJobEdit
 
         ' The lookups load before binding because InitializeRow reads them for every row. A job or
         ' pay grade missing from these active-only lists leaves its cell blank.
-        _PayGrades.DBFind(True, JobPayGradesList.DBFindEnum.ActivePayGrades, 0)
-        _Jobs.DBFind(True, ResidentWorkerJobList.DBFindEnum.ActiveMyFacility, 0, 0)
+        _PayGrades.DBFind(True, JobPayGradesList.DBFindEnum.AllActive, 0)
+        _Jobs.DBFind(True, ResidentWorkerJobList.DBFindEnum.AllActiveByFacility, 0, 0)
         ' A fresh list on each load keeps rows from the previous resident or view mode from
         ' carrying over.
         _JobAssignments = New JobAssignmentsList
 
         Select Case _ShowJobAssignments
             Case ShowJobAssignments.ActiveMyFacility
-                _JobAssignments.DBFind(True, JobAssignmentsList.DBFindEnum.ActiveMyFacility, _Inmate.EntityID, Globals.GlobalSettings.CurrentFacility.FacilityID)
+                _JobAssignments.DBFind(True, JobAssignmentsList.DBFindEnum.AllActiveByFacilityID, _Inmate.EntityID, Globals.GlobalSettings.CurrentFacility.FacilityID)
             Case ShowJobAssignments.ActiveInactiveMyFacility
                 _JobAssignments.DBFind(True, JobAssignmentsList.DBFindEnum.Active_InactiveMyFacility, _Inmate.EntityID, Globals.GlobalSettings.CurrentFacility.FacilityID)
             Case ShowJobAssignments.All

@@ -26,7 +26,7 @@ Public Class ucResidentJobs
         ' An empty list always reloads, even when RefreshList is False.
         If _ResidentJobs.Count < 1 OrElse RefreshList Then
             _ResidentJobs = New ResidentWorkerJobList
-            _ResidentJobs.DBFind(True, ResidentWorkerJobList.DBFindEnum.FindByFacilityID, Globals.GlobalSettings.CurrentFacility.FacilityID, 0)
+            _ResidentJobs.DBFind(True, ResidentWorkerJobList.DBFindEnum.AllByFacility, Globals.GlobalSettings.CurrentFacility.FacilityID, 0)
         End If
         Me.gridJobs.Selected.Rows.Clear()
         Me.gridJobs.BeginUpdate()

@@ -83,7 +83,7 @@ Partial Public Class ucResidentOrders
         BlankItem.DataValue = Nothing
         cmbOnlyRestrictions.Items.Add(BlankItem)
         Dim R As New RestrictionList
-        R.DBFind(RestrictionList.DBFindEnum.AllRestrictions)
+        R.DBFind(RestrictionList.DBFindEnum.All)
 
         For Each item As Restriction In R
             If item.TransactionalRestriction And item.PostOnlyItemsWithin Then
@@ -103,7 +103,7 @@ Partial Public Class ucResidentOrders
         BlankItem.DataValue = Nothing
         cmbRestrictions.Items.Add(BlankItem)
         Dim R As New RestrictionList
-        R.DBFind(RestrictionList.DBFindEnum.AllRestrictions)
+        R.DBFind(RestrictionList.DBFindEnum.All)
 
         For Each item As Restriction In R
             ' Restrictions that post only items within them are left out here and listed in

@@ -340,7 +340,7 @@ Partial Public Class ucResidentOrders
             restrictionlist.dbfind(libLockdown.RestrictionList.DBFindEnum.dbfBySK, GlobalSettings.UserOptions.PrimaryResidentRestriction)
             restrictionrules = GlobalSettings.PrimaryListRules
         End If
-        tmpList.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.dbfResidentsActiveOnlyWithCalculations, "", 0, 0, False, restrictionlist, restrictionrules, clDatabase.SearchParameterGroup.LogicalOperationEnum.sgAnd)
+        tmpList.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.dbfResidentsActiveOnlyWithCalculations, "", 0, 0, False, restrictionlist, restrictionrules, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
         ' Preorders are limited to the residents found above, passed as their ID list.
         tmpPreorders.DBFind(True, libLockdown.PreorderList.DBFindEnum.dbfByEntityIDList, GlobalSettings.UserOptions.DefaultSaleEntityID, tmpList.BuildEntityIDListString)
         tmpproducts.DBFind(True, ProductList.DBFindEnum.All, 0)
@@ -400,7 +400,7 @@ Partial Public Class ucResidentOrders
         Dim sl As SortedList = New SortedList
         GlobalSettings.Locations.ActivateFilter("Type = " & Location.LocationTypeFlags.Location1, "Name ASC", DataViewRowState.CurrentRows)
         Dim reslocs As DataSet
-        reslocs = FinancialEntityList.DBLoadDS(libLockdown.FinancialEntityList.DBLoadEnum.dbfAllLoc1, 0, 0, 0)
+        reslocs = FinancialEntityList.DBLoadDS(libLockdown.FinancialEntityList.DBLoadEnum.Location1, 0, 0, 0)
         Dim alLocs As New ArrayList
         For Each row As DataRow In reslocs.Tables(0).Rows
             alLocs.Add(row("Location1"))

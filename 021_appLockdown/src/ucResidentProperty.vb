@@ -331,7 +331,7 @@ Public Class ucResidentProperty
         If gridProperty.Selected.Rows.Count > 0 Then
             ResidentPropertyList = New ResidentPropertyList
             SaveSelectedRow()
-            ResidentPropertyList.DBFind(True, ResidentPropertyList.DBFindEnum.FindByPrimaryKey, gridProperty.Selected.Rows(0).Cells("ResidentPropertyID").Value, 0, 0)
+            ResidentPropertyList.DBFind(True, ResidentPropertyList.DBFindEnum.ByPropertyID, gridProperty.Selected.Rows(0).Cells("ResidentPropertyID").Value, 0, 0)
             ' An EntityID of zero or less means the item is unassigned, so no resident is passed
             ' to the edit screen.
             If ResidentPropertyList.Count > 0 AndAlso ResidentPropertyList(0).EntityID > 0 Then
@@ -571,7 +571,7 @@ Public Class ucResidentProperty
             If _PropertyDisplay = PropertyDisplayList.Assigned Then
                 ResidentPropertyList.DBFind(True, ResidentPropertyList.DBFindEnum.FindActiveByPropertyGroupID, _SelectedPropertyGroupID, 0, InventoryEntityID())
             Else
-                ResidentPropertyList.DBFind(True, ResidentPropertyList.DBFindEnum.FindUnassignedByPropertyGroupID, _SelectedPropertyGroupID, 0, InventoryEntityID())
+                ResidentPropertyList.DBFind(True, ResidentPropertyList.DBFindEnum.ByGroupIDUnassigned, _SelectedPropertyGroupID, 0, InventoryEntityID())
             End If
         End If
         _ResidentPropertyList = New ResidentPropertyList

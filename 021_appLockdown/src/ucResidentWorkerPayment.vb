@@ -30,7 +30,7 @@ Public Class ucResidentWorkerPayment
     Public Sub Start()
         _JobPayGrades.DBFind(True, JobPayGradesList.DBFindEnum.All, 0)
 
-        _Jobs.DBFind(True, ResidentWorkerJobList.DBFindEnum.FindAllFacility, 0, 0)
+        _Jobs.DBFind(True, ResidentWorkerJobList.DBFindEnum.AllByFacility, 0, 0)
 
         _Residents.Clear()
         If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.JobPayrollCreateFins) Then
@@ -256,10 +256,10 @@ Public Class ucResidentWorkerPayment
                 End If
             End If
 
-            objAssignment = JobAssignments.Find(JobAssignmentsList.FindEnum.FindByID, e.Row.Cells("JobAssignmentID").Value)
+            objAssignment = JobAssignments.Find(JobAssignmentsList.FindEnum.ByJobAssignmentID, e.Row.Cells("JobAssignmentID").Value)
 
             Select Case objPayGrade.PayType
-                Case JobPayGrade.PayTypes.Monthly, JobPayGrade.PayTypes.Hourly
+                Case JobPayGrade.PayTypes.Monthly, JobPayGrade.PayTypes.HoursWorked
                     intAssignedDaysInPeriod = objAssignment.AssignedDaysInPeriod(dtStartDate.Value, dtEndDate.Value)
                 Case JobPayGrade.PayTypes.Daily
                     intAssignedDaysInPeriod = objAssignment.UnpaidDaysWorked

@@ -279,23 +279,23 @@ Public Class ucRestrictGroup
             Residents.Clear()
 
             Dim PrimaryRestriction As New RestrictionList
-            PrimaryRestriction.DBFind(RestrictionList.DBFindEnum.GetByRestrictionID, inmateRestriction.RestrictionID)
+            PrimaryRestriction.DBFind(RestrictionList.DBFindEnum.ByID, inmateRestriction.RestrictionID)
             ' A nonzero PrimaryResidentRestriction setting adds a second lookup into the same
             ' list.
             If libLockdown.Globals.GlobalSettings.UserOptions.PrimaryResidentRestriction <> 0 Then
-                PrimaryRestriction.DBFind(False, RestrictionList.DBFindEnum.GetByRestrictionID, libLockdown.Globals.GlobalSettings.UserOptions.PrimaryResidentRestriction)
+                PrimaryRestriction.DBFind(False, RestrictionList.DBFindEnum.ByID, libLockdown.Globals.GlobalSettings.UserOptions.PrimaryResidentRestriction)
             End If
 
             ' A restriction can be both manual and auto assigned, in which case both queries run
             ' into Residents.
             If inmateRestriction.IsManualAssign = True Then
 
-                Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.GetAllByEntityGroupAndRestriction, FinancialEntity.EntityGroupEnum.Resident, 0, 0, PrimaryRestriction, SearchParameterGroup.LogicalOperationEnum.OpAnd)
+                Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.GetAllByEntityGroupAndRestriction, FinancialEntity.EntityGroupEnum.Resident, 0, 0, PrimaryRestriction, SearchParameterGroup.LogicalOperationEnum.AndOperation)
 
             End If
 
             If inmateRestriction.IsAutoAssign = True Then
-                Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.GetAllByEntityGroupAndRestriction, FinancialEntity.EntityGroupEnum.Resident, 0, 0, PrimaryRestriction, False, SearchParameterGroup.LogicalOperationEnum.OpOr, True, True)
+                Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.GetAllByEntityGroupAndRestriction, FinancialEntity.EntityGroupEnum.Resident, 0, 0, PrimaryRestriction, False, SearchParameterGroup.LogicalOperationEnum.OrOperation, True, True)
 
             End If
 

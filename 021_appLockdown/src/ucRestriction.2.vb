@@ -202,15 +202,15 @@ Partial Public Class ucRestriction
 
         vliIndig.DisplayText = "*"
         ' "*" stores Both, so the rule ignores indigent status.
-        vliIndig.DataValue = RestrictionRule.IndigentStatusOptions.Both
+        vliIndig.DataValue = RestrictionRule.IndigentStatusOptions.Any
         vlIndig.ValueListItems.Add(vliIndig)
         vliIndig = New Infragistics.Win.ValueListItem
         vliIndig.DisplayText = "Y"
-        vliIndig.DataValue = RestrictionRule.IndigentStatusOptions.YesOnly
+        vliIndig.DataValue = RestrictionRule.IndigentStatusOptions.Indigent
         vlIndig.ValueListItems.Add(vliIndig)
         vliIndig = New Infragistics.Win.ValueListItem
         vliIndig.DisplayText = "N"
-        vliIndig.DataValue = RestrictionRule.IndigentStatusOptions.NoOnly
+        vliIndig.DataValue = RestrictionRule.IndigentStatusOptions.NonIndigent
         vlIndig.ValueListItems.Add(vliIndig)
 
         gridRules.DisplayLayout.Bands(0).Columns("IndigentStatus").Style = Infragistics.Win.UltraWinGrid.ColumnStyle.DropDownList
@@ -271,15 +271,15 @@ Partial Public Class ucRestriction
         Dim vliIsActive As Infragistics.Win.ValueListItem = New Infragistics.Win.ValueListItem
 
         vliIsActive.DisplayText = "*"
-        vliIsActive.DataValue = RestrictionRule.IsActiveOptions.Both
+        vliIsActive.DataValue = RestrictionRule.IsActiveOptions.Any
         vlIsActive.ValueListItems.Add(vliIsActive)
         vliIsActive = New Infragistics.Win.ValueListItem
         vliIsActive.DisplayText = "Y"
-        vliIsActive.DataValue = RestrictionRule.IsActiveOptions.YesOnly
+        vliIsActive.DataValue = RestrictionRule.IsActiveOptions.Active
         vlIsActive.ValueListItems.Add(vliIsActive)
         vliIsActive = New Infragistics.Win.ValueListItem
         vliIsActive.DisplayText = "N"
-        vliIsActive.DataValue = RestrictionRule.IsActiveOptions.NoOnly
+        vliIsActive.DataValue = RestrictionRule.IsActiveOptions.Closed
         vlIsActive.ValueListItems.Add(vliIsActive)
 
         gridRules.DisplayLayout.Bands(0).Columns("ResidentIsActive").Style = Infragistics.Win.UltraWinGrid.ColumnStyle.DropDownList

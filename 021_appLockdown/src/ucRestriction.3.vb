@@ -264,7 +264,7 @@ Partial Public Class ucRestriction
       IsNonNegativeNumeric(Row.Cells("Period").Value) Then
         Limit = RestrictionLimits.NewRestrictionLimit
         Limit.RestrictionID = _Restriction.RestrictionID
-        Limit.LimitType = RestrictionLimit.RestrictionLimitType.rlProduct
+        Limit.LimitType = RestrictionLimit.RestrictionLimitType.SingleProduct
         Limit.ProductID = Row.Cells("ProductID").Value
         RowToLimit(Row, Limit)
         Limit.DBNew()
@@ -284,7 +284,7 @@ Partial Public Class ucRestriction
         IsNonNegativeNumeric(Row.Cells("Period").Value) Then
         Limit = RestrictionLimits.NewRestrictionLimit
         Limit.RestrictionID = _Restriction.RestrictionID
-        Limit.LimitType = RestrictionLimit.RestrictionLimitType.rlGroup
+        Limit.LimitType = RestrictionLimit.RestrictionLimitType.SingleGroup
         Limit.ProductGroupID = Row.Cells("GroupID").Value
         RowToLimit(Row, Limit)
         Limit.DBNew()
@@ -304,7 +304,7 @@ Partial Public Class ucRestriction
       IsNonNegativeNumeric(Row.Cells("Period").Value) Then
         Limit = RestrictionLimits.NewRestrictionLimit
         Limit.RestrictionID = _Restriction.RestrictionID
-        Limit.LimitType = RestrictionLimit.RestrictionLimitType.rlPropertyGroup
+        Limit.LimitType = RestrictionLimit.RestrictionLimitType.SinglePropertyGroup
         Limit.PropertyGroupID = Row.Cells("PropertyGroupID").Value
         RowToLimitProperty(Row, Limit, ExcludePeriod)
         Limit.DBNew()

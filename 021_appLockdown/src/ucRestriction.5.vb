@@ -437,17 +437,17 @@ Partial Public Class ucRestriction
         cmbIndigentEmailStatus.Items.Clear()
 
         vli.DisplayText = "Not Applicable"
-        vli.DataValue = RestrictionRule.IndigentEmailStatusOptions.NA
+        vli.DataValue = RestrictionRule.IndigentEmailStatusOptions.NotApplicable
         cmbIndigentEmailStatus.Items.Add(vli)
 
         vli = New Infragistics.Win.ValueListItem
         vli.DisplayText = "Indigent Email Restriction"
-        vli.DataValue = RestrictionRule.IndigentEmailStatusOptions.IE
+        vli.DataValue = RestrictionRule.IndigentEmailStatusOptions.Email
         cmbIndigentEmailStatus.Items.Add(vli)
 
         vli = New Infragistics.Win.ValueListItem
         vli.DisplayText = "Indigent Email Item Restriction"
-        vli.DataValue = RestrictionRule.IndigentEmailStatusOptions.IEItem
+        vli.DataValue = RestrictionRule.IndigentEmailStatusOptions.Item
         cmbIndigentEmailStatus.Items.Add(vli)
 
 

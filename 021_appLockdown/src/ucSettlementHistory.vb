@@ -30,7 +30,7 @@ Public Class ucSettlementHistory
             Dim TheList As New TransactionList
             TheList.DBFind(True, TransactionList.DBFindEnum.TransactionByID, e.Row.Cells("OrigTransactionID").Value)
             Dim TheRcpt As Transaction = TheList.Item(0)
-            TheBank = GlobalSettings.BankAccountsAll.Find(BankAccountList.FindEnum.ByBankAccountID, TheRcpt.BankAccountID)
+            TheBank = GlobalSettings.BankAccountsAll.Find(BankAccountList.FindEnum.ByID, TheRcpt.BankAccountID)
             e.Row.Cells("SourceDestination").Value = "From: " & TheBank.AccountName
         Else
 
@@ -39,7 +39,7 @@ Public Class ucSettlementHistory
             TheList.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, e.Row.Cells("TransactionID").Value)
             ' If the settlement has no detail rows, SourceDestination stays empty.
             If TheList.Count > 0 Then
-                TheBank = GlobalSettings.BankAccountsAll.Find(BankAccountList.FindEnum.ByBankAccountID, TheList.Item(0).TargetBankAccountID)
+                TheBank = GlobalSettings.BankAccountsAll.Find(BankAccountList.FindEnum.ByID, TheList.Item(0).TargetBankAccountID)
                 e.Row.Cells("SourceDestination").Value = "To: " & TheBank.AccountName
             End If
         End If

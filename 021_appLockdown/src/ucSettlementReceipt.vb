@@ -28,7 +28,7 @@ Public Class ucSettlementReceipt
         End If
 
         ' The field keeps only the account of the last row initialized.
-        BankAccount = BankAccounts.Find(BankAccountList.FindEnum.bafptrBankAccountID, e.Row.Cells("BankAccountID").Value)
+        BankAccount = BankAccounts.Find(BankAccountList.FindEnum.ByID, e.Row.Cells("BankAccountID").Value)
         e.Row.Cells("From").Value = BankAccount.AccountName
 
     End Sub
@@ -56,9 +56,9 @@ Public Class ucSettlementReceipt
         ' A zero SettlementSavingsCashDrawerID counts as unset, so the savings cash drawer is used
         ' instead.
         If Globals.GlobalSettings.UserOptions.SettlementSavingsCashDrawerID() <> 0 Then
-            CashDrawers.DBFind(CashDrawerList.DBFindEnum.dbfCashDrawerID, Globals.GlobalSettings.UserOptions.SettlementSavingsCashDrawerID)
+            CashDrawers.DBFind(CashDrawerList.DBFindEnum.ByID, Globals.GlobalSettings.UserOptions.SettlementSavingsCashDrawerID)
         Else
-            CashDrawers.DBFind(CashDrawerList.DBFindEnum.dbfCashDrawerID, Globals.GlobalSettings.UserOptions.SavingsCashDrawerID)
+            CashDrawers.DBFind(CashDrawerList.DBFindEnum.ByID, Globals.GlobalSettings.UserOptions.SavingsCashDrawerID)
         End If
 
         If CashDrawers.Count > 0 Then

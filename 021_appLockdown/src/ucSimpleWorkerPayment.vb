@@ -171,7 +171,7 @@ Public Class ucSimpleWorkerPayment
                                 If assignment.JobID = cmbJobs.SelectedItem.DataValue AndAlso DirectCast(UcAccountFind1.SelectedItem.DataValue, FinancialEntity).EntityID = assignment.EntityID Then
                                     assignment.UnpaidDaysWorked = nmDays.Text
                                     assignment.DBUpdate(Nothing)
-                                    _JobAssignments.DBFind(False, JobAssignmentsList.DBFindEnum.FindByJobAssignmentID, assignment.JobAssignmentID, 0)
+                                    _JobAssignments.DBFind(False, JobAssignmentsList.DBFindEnum.ByID, assignment.JobAssignmentID, 0)
                                     decline = True
                                     Exit For
                                 End If
@@ -200,7 +200,7 @@ Public Class ucSimpleWorkerPayment
                                     assignment.Terminate()
                                     assignment.DateTerminated = dtEndDate.Value
                                     assignment.DBNew(Nothing)
-                                    _JobAssignments.DBFind(False, JobAssignmentsList.DBFindEnum.FindByJobAssignmentID, assignment.JobAssignmentID, 0)
+                                    _JobAssignments.DBFind(False, JobAssignmentsList.DBFindEnum.ByID, assignment.JobAssignmentID, 0)
                                     decline = True
                                 End If
                             End If
@@ -250,7 +250,7 @@ Public Class ucSimpleWorkerPayment
 
         ' TotalPay is computed here from the pay period dates current when the row is initialized.
         ' Nothing in this class recomputes it when the dates change.
-        Dim _JobAssignment = _JobAssignments.Find(JobAssignmentsList.FindEnum.FindByID, e.Row.Cells("JobAssignmentID").Value)
+        Dim _JobAssignment = _JobAssignments.Find(JobAssignmentsList.FindEnum.ByJobAssignmentID, e.Row.Cells("JobAssignmentID").Value)
 
         ' This makes one database lookup per row each time a row initializes, and it overwrites
         ' the shared _Resident field.

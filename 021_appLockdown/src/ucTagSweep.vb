@@ -113,7 +113,7 @@ Public Class ucTagSweep
 
         Dim trnBillPayTransactions As New TransactionList
 
-        trnBillPayTransactions.LoadBillPayments(trnOrigTransactionList, TransactionList.BillPaymentsFindEnum.LoadPayments, cmbFunds.SelectedItem.DataValue, _
+        trnBillPayTransactions.LoadBillPayments(trnOrigTransactionList, TransactionList.BillPaymentsFindEnum.BillPayments, cmbFunds.SelectedItem.DataValue, _
                _StartDate.Date, GlobalSettings.UserOptions.TagRemittanceCutOffDate(""), modGeneral.MaxDayDate(_EndDate.Date))
 
 
@@ -236,7 +236,7 @@ Public Class ucTagSweep
       ' Inclusion comes from _dctInclude, not the Include cell. Hidden rows are still in
       ' gridTags.Rows.
       If _dctInclude(CLng(row.Cells("TagID").Value)) = True Then
-        Dim objTag As Tag = Tags.Find(TagList.FindEnum.byTag, row.Cells("TagID").Value)
+        Dim objTag As Tag = Tags.Find(TagList.FindEnum.ByTagID, row.Cells("TagID").Value)
 
         ' A per-tag Paid To is required only in one-check-per-tag mode. All missing names are
         ' gathered so one message lists them all.
@@ -249,7 +249,7 @@ Public Class ucTagSweep
           End If
         End If
 
-        objTransList.Add(Tags.Find(TagList.FindEnum.byTag, row.Cells("TagID").Value))
+        objTransList.Add(Tags.Find(TagList.FindEnum.ByTagID, row.Cells("TagID").Value))
       End If
     Next
     If PaidToErrorCount > 0 Then

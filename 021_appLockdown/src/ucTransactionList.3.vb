@@ -130,19 +130,19 @@ Partial Class ucTransactionList
 
                 ' Nothing is returned when the drawer is not cached. The pictures are then hidden
                 ' and the drawer name is left empty.
-                Dim cdList As CashDrawer = GlobalSettings.CashDrawerCache.Find(CashDrawerList.FindEnum.CashDrawerID, t.CashDrawerID)
+                Dim cdList As CashDrawer = GlobalSettings.CashDrawerCache.Find(CashDrawerList.FindEnum.ByID, t.CashDrawerID)
 
                 ' Pictures apply only to kiosk drawers. The web service is used when that option
                 ' is set. Otherwise the folder is used, and only when a path is configured.
                 If Not IsNothing(cdList) AndAlso cdList.IsKiosk Then
-                    If UserOptions.ATMTransactionPictureWS Then
+                    If GlobalSettings.UserOptions.ATMTransactionPictureWS Then
                         ' The proxy is created on first use and reused for later selections.
                         If _WS Is Nothing Then
                             _WS = libLockdown.ServiceWrappers.GetLockdownTransfer
                         End If
                         LoadTransactionPicturesWS(t)
                     Else
-                        If Not UserOptions.TransactionPicturePath = "" Then
+                        If Not GlobalSettings.UserOptions.TransactionPicturePath = "" Then
                             LoadTransactionPictures(t)
                         End If
                     End If
@@ -532,8 +532,8 @@ Partial Class ucTransactionList
         Path = CType(Transaction.DatePosted, Date).ToString("MM_dd_yyyy")
 
 
-        _FacePicture = New FileInfo(System.IO.Path.Combine(UserOptions.TransactionPicturePath, Path) & "\" & Transaction.GUIDReference.Trim & "_Face.jpg")
-        _LicensePicture = New FileInfo(System.IO.Path.Combine(UserOptions.TransactionPicturePath, Path) & "\" & Transaction.GUIDReference.Trim & "_License.jpg")
+        _FacePicture = New FileInfo(System.IO.Path.Combine(GlobalSettings.UserOptions.TransactionPicturePath, Path) & "\" & Transaction.GUIDReference.Trim & "_Face.jpg")
+        _LicensePicture = New FileInfo(System.IO.Path.Combine(GlobalSettings.UserOptions.TransactionPicturePath, Path) & "\" & Transaction.GUIDReference.Trim & "_License.jpg")
 
         ' The helper reads _FacePicture and _LicensePicture, so they are set before the work is
         ' queued.

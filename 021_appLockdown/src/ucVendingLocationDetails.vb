@@ -196,7 +196,7 @@ Public Class ucVendingLocationDetails
     End If
     ' The product list is loaded with a where clause built from this location's detail product
     ' IDs. For a new location the detail list is empty.
-    Dim ProdWhereClause As String = VendLocDetailList.BuildList(libLockdown.VendingLocationDetailList.BuildListEnum.ProductIDs)
+    Dim ProdWhereClause As String = VendLocDetailList.BuildList(libLockdown.VendingLocationDetailList.BuildListEnum.Products)
     _ProductList.DBFind(True, libLockdown.ProductList.DBFindEnum.ProductWhereClause, ProdWhereClause)
     SeedVendLocList(VendLocDetailList)
     BindVendingLocationDetails(_VendLocations)

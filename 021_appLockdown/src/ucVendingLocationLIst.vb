@@ -12,7 +12,7 @@ Public Class ucVendingLocationLIst
         If GlobalSettings.UserOptions.IsWarehouse Then
             _VendingLocations.DBFind(True, VendingLocationList.DBFindEnum.CustomerOnsite)
         Else
-            _VendingLocations.DBFind(True, VendingLocationList.DBFindEnum.Active)
+            _VendingLocations.DBFind(True, VendingLocationList.DBFindEnum.AllActive)
         End If
         BindLocationGrid(_VendingLocations)
     End Sub
@@ -84,7 +84,7 @@ Public Class ucVendingLocationLIst
                 ' location, and customers whose detail record names this location. Both lookups
                 ' feed CustVendCheck.
                 If VendMachList.Count > 0 Then
-                    CustVendCheck.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, VendMachList.BuildList(VendingMachineList.BuildListEnum.CustomerIDs))
+                    CustVendCheck.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, VendMachList.BuildList(VendingMachineList.BuildListEnum.Customers))
                 End If
 
                 Dim CustDetList As CustomerDetailList

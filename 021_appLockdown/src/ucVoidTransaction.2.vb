@@ -117,7 +117,7 @@ Partial Public Class ucVoidTransaction
 
                 ' The cash drawer name comes from the cached list and is blank when no drawer
                 ' matches.
-                Dim DepID As Object = GlobalSettings.CashDrawerCache.Find(libLockdown.CashDrawerList.FindEnum.CashDrawerID, gridTransactions.Selected.Rows(0).Cells("CashDrawerID").Value)
+                Dim DepID As Object = GlobalSettings.CashDrawerCache.Find(libLockdown.CashDrawerList.FindEnum.ByID, gridTransactions.Selected.Rows(0).Cells("CashDrawerID").Value)
 
                 If Not IsNothing(DepID) Then
                     lblCashDrawer.Text = DepID.Name
@@ -347,7 +347,7 @@ Partial Public Class ucVoidTransaction
             End If
         ElseIf Transaction.Tag > 0 Then
             Dim trdl As New TransactionDetailList
-            trdl.DBFind(True, TransactionDetailList.DBFindEnum.TransID, Transaction.TransactionID)
+            trdl.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, Transaction.TransactionID)
             If trdl.Count > 0 Then
                 Dim trd As TransactionDetail = trdl.Item(0)
                 ' A deposit already taken into a remittance must wait until that remittance check
@@ -385,7 +385,7 @@ Partial Public Class ucVoidTransaction
                 TransactionList.Add(Transactions.Item(gridTransactions.Selected.Rows(rowIndex).Index))
                 rowBad = False
                 ' A transaction written before its bank account's DateLocked cannot be fixed.
-                If TransactionList.Item(rowIndex).DateWritten < baList.Find(BankAccountList.FindEnum.BankAccountID, TransactionList.Item(rowIndex).BankAccountID).DateLocked Then
+                If TransactionList.Item(rowIndex).DateWritten < baList.Find(BankAccountList.FindEnum.ByID, TransactionList.Item(rowIndex).BankAccountID).DateLocked Then
                     anyLocked = True
                     rowBad = True
                 End If

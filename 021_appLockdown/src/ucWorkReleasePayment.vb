@@ -169,7 +169,7 @@ Public Class ucWorkReleasePayment
                 nmFeePercent.Value = detail.CommissionRate / 1000
             End If
             row.Cells("Employer").Value = emp.Name
-            Dim w As WorkSignouts = _WorkReleases.Find(WorkSignoutsList.FindEnum.FindBySignoutID, CLng(row.Cells("WorkSignoutID").Text.Trim))
+            Dim w As WorkSignouts = _WorkReleases.Find(WorkSignoutsList.FindEnum.ByWorkSignoutID, CLng(row.Cells("WorkSignoutID").Text.Trim))
             If w IsNot Nothing Then
                 row.Cells("Time Out").Value = w.DateOut
                 row.Cells("TimeIn").Value = w.DateIn
@@ -352,7 +352,7 @@ Public Class ucWorkReleasePayment
                         'gather a list of all checkboxes that are selected
                         For Each row In gridResidents.Rows
                             If row.Cells("Pay").Value = True Then
-                                WorkSignoutList.DBFind(False, WorkSignoutsList.DBFindEnum.FindBySignoutID, row.Cells("WorkSignoutID").Value)
+                                WorkSignoutList.DBFind(False, WorkSignoutsList.DBFindEnum.ByWorkSignoutID, row.Cells("WorkSignoutID").Value)
                             End If
                         Next
 
