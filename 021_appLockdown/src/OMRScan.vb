@@ -45,7 +45,7 @@ Public Class OMRScan
     Private Sub myScanMgr_OnGeneralError(ByVal genError As GeneralError) Handles myScanMgr.OnGeneralError
         Dim Errmsg As String = genError.Message
         Select Case genError.ErrorType
-            Case L_ERRMSG_TYPE_ENUM.L_ERRMSG_TYPE_KERNEL
+            Case L_ERRMSG_TYPE_ENUM.L_ERRMSG_TYPE_YESNO_NOFATAL
                 If MsgBox(Errmsg, MsgBoxStyle.YesNo, "Scanning Error") = MsgBoxResult.Yes Then
                     myScanMgr.SetGenErrorResolution(L_GENERROR_RESOLUTION_ENUM.L_GENERROR_RESOLUTION_CONTINUE)
                 Else
@@ -53,7 +53,7 @@ Public Class OMRScan
                 End If
             ' For warnings the answer mapping is the reverse of kernel errors: Yes stops the
             ' session and No lets it continue.
-            Case L_ERRMSG_TYPE_ENUM.L_ERRMSG_TYPE_WARNING
+            Case L_ERRMSG_TYPE_ENUM.L_ERRMSG_TYPE_YESNO_YESFATAL
                 If MsgBox(Errmsg, MsgBoxStyle.YesNo, "Scanning Error") = MsgBoxResult.Yes Then
                     myScanMgr.SetGenErrorResolution(L_GENERROR_RESOLUTION_ENUM.L_GENERROR_RESOLUTION_STOP)
                 Else
@@ -64,7 +64,7 @@ Public Class OMRScan
             Case L_ERRMSG_TYPE_ENUM.L_ERRMSG_TYPE_FATAL
                 MsgBox(Errmsg, MsgBoxStyle.Information, "Scanning Fatal Error")
                 myScanMgr.SetGenErrorResolution(L_GENERROR_RESOLUTION_ENUM.L_GENERROR_RESOLUTION_STOP)
-            Case L_ERRMSG_TYPE_ENUM.L_ERRMSG_TYPE_INFO
+            Case L_ERRMSG_TYPE_ENUM.L_ERRMSG_TYPE_NOT_FATAL
                 MsgBox(Errmsg, MsgBoxStyle.Information, "Scanning Error")
                 myScanMgr.SetGenErrorResolution(L_GENERROR_RESOLUTION_ENUM.L_GENERROR_RESOLUTION_STOP)
             Case Else
@@ -196,9 +196,9 @@ Public Class OMRScan
                     Case L_EVENTTYPES_ENUM.L_EVENTTYPE_DOCCOMPLETE
                         Dim DocO As DocOutput
                         DocO = myScanMgr.GetDocOutput
-                    Case L_EVENTTYPES_ENUM.L_EVENTTYPES_STATE
+                    Case L_EVENTTYPES_ENUM.L_EVENTTYPE_SESSIONCOMPLETE
                         GetMoreData = False
-                    ' Any event type other than sheet, document or state ends the loop after a
+                    ' Any event type other than sheet, document or session complete ends the loop after a
                     ' message.
                     Case Else
                         MsgBox("Error Uknown State" & e)
@@ -207,7 +207,7 @@ Public Class OMRScan
                 ' StopNow is checked once per scanner event, so a stop request takes effect only
                 ' after the next event arrives.
                 If GetMoreData And modScan.StopNow Then
-                    myScanMgr.Stop(L_WHENTOSTOP_ENUM.L_WHENTOSTOP_ASAP)
+                    myScanMgr.Stop(L_WHENTOSTOP_ENUM.L_WHENTOSTOP_EOFSHEET)
                     GetMoreData = False
                 End If
             End While
@@ -217,7 +217,7 @@ Public Class OMRScan
     End Sub
     Public Sub StopScan()
         Try
-            myScanMgr.Stop(L_WHENTOSTOP_ENUM.L_WHENTOSTOP_ASAP)
+            myScanMgr.Stop(L_WHENTOSTOP_ENUM.L_WHENTOSTOP_EOFSHEET)
             ' SessionComplete is raised here directly as well as from OnSessionComplete, so
             ' handlers may see it more than once for one session.
             RaiseEvent SessionComplete()
@@ -282,9 +282,9 @@ Public Class OMRScan
             mySession.ProfileDirectory = GlobalSettings.StationConfig.SharedFolder
             mySession.Application = modScan.ScanApplication.ToString.PadLeft(3, "0")
             mySession.LightSource = L_LIGHT_SOURCE_ENUM.L_LIGHT_SOURCE_UV
-            myScanMgr.Scan(mySession, L_PORT_ENUM.L_PORT_NONE)
+            myScanMgr.Scan(mySession, L_PORT_ENUM.L_PORT_USE_CURRENT)
             Scan = "Scanning In Progress"
-            ' In synchronous mode this call blocks until the scanner reports a state event or a
+            ' In synchronous mode this call blocks until the scanner reports session complete or a
             ' stop is requested.
             If mySession.Synchronous Then
                 GetScannedData()

@@ -43,7 +43,7 @@ Public Class frmBondContactEdit
         ' FirstName holds the clerk's first name for Clerk_of_Courts and the court or agency name
         ' for every other type. If nothing is selected, the court name is used.
         If cmbType.SelectedIndex >= 0 Then
-            If cmbType.SelectedItem.DataValue = Contact.ContactType.Clerk_of_Courts Then
+            If cmbType.SelectedItem.DataValue = Contact.ContactType.ClerkOfCourts Then
                 Contact.FirstName = txtFirstName.Text
             Else
                 Contact.FirstName = txtCourtName.Text
@@ -78,7 +78,7 @@ Public Class frmBondContactEdit
 
             For Each c As Contact In cs
                 If c.ContactID <> Contact.ContactID Then
-                    c.Type = Contact.ContactType.NotSpecified
+                    c.Type = Contact.ContactType.Unspecified
 
                     ' For a new entity the demoted contacts change only in memory and are not
                     ' written to the database.
@@ -105,7 +105,7 @@ Public Class frmBondContactEdit
 
             ' This mirrors the save mapping, so FirstName is shown in the box that cmdSave reads
             ' back. The other box is cleared and disabled.
-            If _Contact.Type = Contact.ContactType.Clerk_of_Courts Then
+            If _Contact.Type = Contact.ContactType.ClerkOfCourts Then
                 txtCourtName.Text = ""
                 txtCourtName.Enabled = False
 
@@ -152,7 +152,7 @@ Public Class frmBondContactEdit
 
             vl = New Infragistics.Win.ValueListItem
             vl.DisplayText = "Standard"
-            vl.DataValue = Contact.ContactType.NotSpecified
+            vl.DataValue = Contact.ContactType.Unspecified
             cmbType.Items.Add(vl)
             ' Preselecting Standard gives the combo a selection even when the contact's type
             ' matches no item.
@@ -160,7 +160,7 @@ Public Class frmBondContactEdit
 
             vl = New Infragistics.Win.ValueListItem
             vl.DisplayText = "Clerk of Courts"
-            vl.DataValue = Contact.ContactType.Clerk_of_Courts
+            vl.DataValue = Contact.ContactType.ClerkOfCourts
             cmbType.Items.Add(vl)
 
             vl = New Infragistics.Win.ValueListItem
@@ -179,7 +179,7 @@ Public Class frmBondContactEdit
 
     Private Sub cmbType_SelectionChanged(sender As Object, e As EventArgs) Handles cmbType.SelectionChanged
         If Mode = EntryMode.Bonding Then
-            If cmbType.SelectedItem.DataValue = Contact.ContactType.Clerk_of_Courts Then
+            If cmbType.SelectedItem.DataValue = Contact.ContactType.ClerkOfCourts Then
                 lblTitle.Visible = True
                 txtTitle.Enabled = True
 

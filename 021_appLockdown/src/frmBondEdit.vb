@@ -471,7 +471,7 @@ Public Class frmBondEdit
             Dim flstResCurr As New FinancialEntityList
             Dim flstBond As New FinancialEntityList
 
-            flstResCurr.DBFind(True, FinancialEntityList.DBFindEnum.Find_FE_EntityID, _Bond.PrimaryEntityID)
+            flstResCurr.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _Bond.PrimaryEntityID)
             If flstResCurr.Count > 0 Then
                 'if the resident exists set the pointer and load the GUI control.
                 _Resident = flstResCurr(0)
@@ -479,7 +479,7 @@ Public Class frmBondEdit
                 afResident.Text = _Resident.DisplayName
             End If
 
-            flstBond.DBFind(True, FinancialEntityList.DBFindEnum.Find_FE_EntityID, _Bond.SecEntityID)
+            flstBond.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _Bond.SecEntityID)
             If flstBond.Count > 0 Then
                 _BondFund = flstBond(0)
                 afCounty.Value = _BondFund
@@ -619,7 +619,7 @@ Public Class frmBondEdit
                 Return
             End If
 
-            If _BondDetail.BondStatus <> TransactionDetail.BondState.Outstanding Then
+            If _BondDetail.BondStatus <> TransactionDetail.BondStatuses.Unpaid Then
                 MessageBox.Show("This bond has been cancelled.  The amount cannot be changed.", "Cannot Change Cancelled Bond", MessageBoxButtons.OK)
                 Return
             End If
@@ -650,7 +650,7 @@ Public Class frmBondEdit
                 Return
             End If
 
-            If _BondDetail.BondStatus <> TransactionDetail.BondState.Outstanding Then
+            If _BondDetail.BondStatus <> TransactionDetail.BondStatuses.Unpaid Then
                 MessageBox.Show("This bond has been cancelled.  The 10% deposit value cannot be changed.", "Cannot Change Cancelled Bond", MessageBoxButtons.OK)
                 chkTenPercentDeposit.Checked = _BondDetail.BondPercentDeposit
                 Return

@@ -247,7 +247,7 @@ Public Class frmBondFundEdit
         If Committed Then
             ' The agency is read again from the database by ID instead of using the picker's
             ' object.
-            _EntityList.DBFind(True, FinancialEntityList.DBFindEnum.FindByEntityID, Entity.EntityID)
+            _EntityList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Entity.EntityID)
             _Entity = _EntityList.Item(0)
             LoadContact()
             LoadBankAccounts()
@@ -258,7 +258,7 @@ Public Class frmBondFundEdit
 
     Private Sub LoadContact()
         Dim ContactList As New ContactList
-        ContactList.DBFind(ContactList.DBFindEnum.ContactListByEntityID, _Entity.EntityID, Contact.ContactType.Company)
+        ContactList.DBFind(ContactList.DBFindEnum.ByEntityID, _Entity.EntityID, Contact.ContactType.Company)
         ' A new entity never reuses a stored contact, even if the lookup returns rows.
         If ContactList.Count > 0 And Not _Entity.IsNew Then
             _Contact = ContactList.Item(0)

@@ -41,12 +41,12 @@ Public Class frmBondRefund
             
             'One entitiy is loaded into the collection
             Dim Entities As New FinancialEntityList
-            Entities.DBFind(True, FinancialEntityList.DBFindEnum.ID, _Bond.PrimaryEntityID)
+            Entities.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _Bond.PrimaryEntityID)
             If Entities.Count = 0 Then Throw New Exception("Could not load resident for the specified bond")
             _BondingEntity = Entities(0)
 
             'Two entities are loaded into the collection
-            Entities.DBFind(False, FinancialEntityList.DBFindEnum.ID, _Bond.SecEntityID)
+            Entities.DBFind(False, FinancialEntityList.DBFindEnum.EntityID, _Bond.SecEntityID)
             If Entities.Count = 1 Then Throw New Exception("Could not load agency for bond.")
             _BondAgency = Entities(1)
 
@@ -151,7 +151,7 @@ Public Class frmBondRefund
 
         ' The next check number follows the last one used on the agency's primary bank account.
         UcCheck1.CheckNumber = GlobalSettings.UserOptions.CheckNumberLast(_BondAgency.PrimaryBankAccountID) + 1
-        UcCheck1.BankAccount = GlobalSettings.BankAccountsAll.Find(libLockdown.BankAccountList.FindEnum.ID, _BondAgency.PrimaryBankAccountID)
+        UcCheck1.BankAccount = GlobalSettings.BankAccountsAll.Find(libLockdown.BankAccountList.FindEnum.ByID, _BondAgency.PrimaryBankAccountID)
         UcCheck1.PrintCheck = GlobalSettings.UserOptions.CheckPrintDefault Or GlobalSettings.UserOptions.PrintCheckByDefault
         UcCheck1.Start()
         UcCheck1.IsBondRefund = True

@@ -154,7 +154,7 @@ Public Class frmBondsmanEdit
     Private Sub afCounty_AccountSelected(ByVal Entity As libLockdown.FinancialEntity, ByVal Committed As Boolean) Handles afCounty.AccountSelected
         ' Only committed selections load a record; uncommitted ones leave the screen as it is.
         If Committed = True Then
-            _EntityList.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.ByEntityID, Entity.EntityID)
+            _EntityList.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityID, Entity.EntityID)
             ' Reloads the record by EntityID instead of editing the instance the lookup passed in;
             ' the first match becomes the entity on screen.
             _Entity = _EntityList.Item(0)

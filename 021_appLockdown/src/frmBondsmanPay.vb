@@ -25,7 +25,7 @@ Public Class frmBondsmanPay
         Set(ByVal value As Transaction)
             _Bond = value
             Dim Residents As New FinancialEntityList
-            Residents.DBFind(True, FinancialEntityList.DBFindEnum.dbByEntityID, _Bond.PrimaryEntityID)
+            Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _Bond.PrimaryEntityID)
             If Residents.Count = 0 Then
                 Throw New Exception("Could not load resident for bond")
             Else

@@ -267,7 +267,7 @@ Public Class frmJobAssignmentEdit
         'Make sure that this assignment would not exceed the max amount of assignments for each pay grade.
         If Grade.MaxAssignments > 0 AndAlso _Assignment.DateTerminated = DefaultDate Then
             Dim TerminationRecords As New JobAssignmentsList
-            TerminationRecords.DBFind(True, JobAssignmentsList.DBFindEnum.ByPaygradeID, Grade.PayGradeID, Globals.GlobalSettings.CurrentFacility.FacilityID)
+            TerminationRecords.DBFind(True, JobAssignmentsList.DBFindEnum.ByJobPaygradeID, Grade.PayGradeID, Globals.GlobalSettings.CurrentFacility.FacilityID)
             ' The pay grade cap applies only while no termination date is set. A MaxAssignments of
             ' 0 or less means no cap.
             If TerminationRecords.Count >= Grade.MaxAssignments Then

@@ -14,7 +14,7 @@ Public Class frmScanError
   Private Sub CmdStop_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdStop.Click
     ' The choice is reported to the scan manager before Close, so it is recorded before the dialog
     ' goes away.
-    myScanMgr.ReportScanErrRes(ScanToolsPlusLink.L_SCANERROR_RESOLUTION_ENUM.L_ABORT_BATCH)
+    myScanMgr.ReportScanErrRes(ScanToolsPlusLink.L_SCANERROR_RESOLUTION_ENUM.L_SCANERROR_RESOLUTION_STOP)
     Me.Close()
   End Sub
 

@@ -2,9 +2,11 @@ Imports libLockdown
 Imports libLockdown.Globals
 
 ''' <summary>
-''' The purchasing, price list, order picking, fund sweep, bank interest, settlement, tag sweep
-''' and receipt reports that the screens run: each loads what its report reads, sets its title
-''' and shows it.
+''' The reports the screens run that the other parts of modReports leave out: purchasing, price
+''' lists, picked orders, fund sweeps, bank interest, settlements, debt letters and TRIP, payment
+''' plans, electronic monitoring, bonds, gift cards, ACHs, the timed e-mailed reports, tag sweeps,
+''' invoice receipts, visits, payroll and property. Each loads what its report reads, sets its
+''' title and shows it.
 ''' </summary>
 Partial Module modReports
 
@@ -229,18 +231,28 @@ Partial Module modReports
         Return DocGuid
     End Function
 
-    ''' <summary>Prints again the debt letters of the residents whose letters are marked for reprinting.</summary>
+    ''' <summary>
+    ''' Prints again the letter of a type for the residents on active payment plans who were sent
+    ''' it since they last came in (their letter-sent events after the account last closed).
+    ''' </summary>
     Public Sub ReprintPaymentPlanDebtLetter(ByVal LetterType As FinancialEntity.DebtLetterTypes)
+        Dim Sent As ResidentEvent.Actions
+        Select Case LetterType
+            Case FinancialEntity.DebtLetterTypes.Second : Sent = ResidentEvent.Actions.SecondLetterSent
+            Case FinancialEntity.DebtLetterTypes.Third : Sent = ResidentEvent.Actions.ThirdLetterSent
+            Case FinancialEntity.DebtLetterTypes.MissedPayment : Sent = ResidentEvent.Actions.MissedPaymentLetterSent
+            Case Else : Sent = ResidentEvent.Actions.FirstLetterSent
+        End Select
+        Dim Plans As New PaymentPlanList
+        Plans.DBFind(True, PaymentPlanList.DBFindEnum.AllActiveAndConfirmed)
         Dim Events As New ResidentEventList
-        Events.DBFind(True, ResidentEventList.DBFindEnum.DebtLetterReprinting, Nothing)
+        If Plans.Count > 0 Then Events.DBFind(True, ResidentEventList.DBFindEnum.DebtLetterReprinting, Sent, Plans.BuildEntityIDList)
         If Events.Count = 0 Then
             MsgBox("There are no debt letters to reprint.", MsgBoxStyle.Information)
             Exit Sub
         End If
         Dim Residents As New FinancialEntityList
-        For Each Ev As ResidentEvent In Events
-            Residents.DBFind(False, FinancialEntityList.DBFindEnum.EntityID, Ev.EntityID)
-        Next
+        Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, Events.BuildEntityIDList)
         RunDebtLetterReport(modPrinting.ViewPrintEnum.Print, Residents, False, #1/1/1900#, Date.Now, LetterType)
     End Sub
 
@@ -895,7 +907,8 @@ Partial Module modReports
     Public Sub RunCreditAgreementReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Resident As FinancialEntity, ByVal Amount As Integer, ByVal Fee As Integer, ByVal IsVoid As Boolean, ByVal UserName As String, ByVal Address As String)
         Dim Report As New rptCreditAgree With {.ResidentName = Resident.DisplayName, .ResidentEntityID = Resident.EntityID, .DepositAmount = Amount, .FeeAmount = Fee, .IsVoid = IsVoid, .Address = Address,
                                                .UserName = If(UserName = "", GlobalSettings.CurrentUser.UserName, UserName), .ShowPreFilledFields = True}
-        ShowTitled(Destination, Report, "Credit Card Agreement", "")
+        Report.Document.Name = "Credit Card Agreement"
+        ShowReport(Destination, Report)
     End Sub
 
     Public Sub RunCreditAgreementReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Resident As FinancialEntity, ByVal Amount As Integer, ByVal Fee As Integer, ByVal UserName As String, ByVal Address As String)

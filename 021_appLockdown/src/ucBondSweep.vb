@@ -10,7 +10,7 @@ Public Class ucBondSweep
     Private _CashDrawer As libLockdown.CashDrawer
 
     Public Sub Start()
-        Me.Funds.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.ActiveEntitiesByGroup, libLockdown.FinancialEntity.EntityGroupEnum.Fund)
+        Me.Funds.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.ActiveGroup, libLockdown.FinancialEntity.EntityGroupEnum.Fund)
 
         ' Under the OPUS and StateStreet interfaces checks are never printed from this screen, and
         ' the user cannot turn printing back on.
@@ -50,7 +50,7 @@ Public Class ucBondSweep
         If libLockdown.Globals.GlobalSettings.UserOptions.BondClosedBeforePay Then
             _Bonds.DBFind(True, libLockdown.TransactionList.DBFindEnum.BondsNotSwept, 0)
         Else
-            _Bonds.DBFind(True, libLockdown.TransactionList.DBFindEnum.BondsActive, 0)
+            _Bonds.DBFind(True, libLockdown.TransactionList.DBFindEnum.BondsActiveAll, 0)
         End If
         _Details.DBFind(_Bonds, libLockdown.TransactionDetailList.DBFindListEnum.Bonds)
 
@@ -247,7 +247,7 @@ Public Class ucBondSweep
             Me._Bonds.ActivateFilter("SecEntityID = " & Fund.EntityID & " AND ClrAmount > 0")
 
             ContactList = New libLockdown.ContactList
-            ContactList.DBFind(libLockdown.ContactList.DBFindEnum.ContactListByEntity, Fund.EntityID)
+            ContactList.DBFind(libLockdown.ContactList.DBFindEnum.ByEntityID, Fund.EntityID)
             ' Contacts are ordered by last name, first name and ContactID, so the same contact
             ' supplies the pay-to address on every run.
             ContactList.ActivateFilter(, "LastName ASC, FirstName ASC, ContactID ASC")
@@ -359,7 +359,7 @@ Public Class ucBondSweep
             intTransID = Fund.CheckDisbursement(libLockdown.Globals.GlobalSettings.Database, Nothing, Fund.CheckPayTo, CheckNumber, BondBalance, strComment, True, True, Date.Now, Date.Now, "", 0, 0, _CashDrawer.BankAccountID, False) 'Single Check bond debit memo
 
             ContactList = New libLockdown.ContactList
-            ContactList.DBFind(libLockdown.ContactList.DBFindEnum.ContactListByEntity, Fund.EntityID)
+            ContactList.DBFind(libLockdown.ContactList.DBFindEnum.ByEntityID, Fund.EntityID)
             ContactList.ActivateFilter(, "LastName ASC, FirstName ASC, ContactID ASC")
             ContactList.FilterUpdateEnable()
             If ContactList.Count > 0 Then CurrentContact = ContactList(0)

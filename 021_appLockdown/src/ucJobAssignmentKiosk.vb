@@ -51,12 +51,12 @@ Public Class ucJobAssignmentKiosk
 #Region " ---------Public subroutines---------"
     Private Sub ucJobAssignmentKiosk_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         'Load necessary data and start maintenance thread
-        _Jobs.DBFind(True, ResidentWorkerJobList.DBFindEnum.FindByFacilityID, GlobalSettings.CurrentFacility.FacilityID, 0)
+        _Jobs.DBFind(True, ResidentWorkerJobList.DBFindEnum.AllByFacility, GlobalSettings.CurrentFacility.FacilityID, 0)
         ' Pay grades are limited to the jobs just loaded, so the jobs must be loaded first. These
         ' caches are not reloaded afterwards; items missing from them are looked up in the
         ' database by the scan handler.
         _JobPayGrades.DBFind(True, JobPayGradesList.DBFindEnum.FindByJobID, _Jobs.BuildJobIDListString)
-        _Residents.DBFind(True, FinancialEntityList.DBFindEnum.FindByEntityGroupID, FinancialEntity.EntityGroupEnum.Residents, Nothing, False)
+        _Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident, Nothing, False)
         _timMaintenance = New Timer
         _timMaintenance.Interval = 600000    '= 10 minutes
         _timMaintenance.Start()
@@ -146,7 +146,7 @@ Public Class ucJobAssignmentKiosk
 
     Private Sub gridJobs_InitializeRow(sender As Object, e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs) Handles gridJobs.InitializeRow
         Dim JobAssignmentID As Integer = e.Row.Cells("JobAssignmentID").Value
-        Dim Assignment As JobAssignment = _Assignments.Find(JobAssignmentsList.FindEnum.FindByJobAssignmentID, JobAssignmentID)
+        Dim Assignment As JobAssignment = _Assignments.Find(JobAssignmentsList.FindEnum.ByJobAssignmentID, JobAssignmentID)
 
         Dim Job As ResidentWorkerJob = _Jobs.Find(Assignment.JobID)
         Dim Paygrade As JobPayGrade = _JobPayGrades.Find(Assignment.JobPayGradeID)
@@ -289,7 +289,7 @@ Public Class ucJobAssignmentKiosk
                             'The job pay grade is not in the cached grid who may not be active either
                             'so we have to try to find it.
                             Dim PayGrades As New JobPayGradesList
-                            PayGrades.DBFind(True, JobPayGradesList.DBFindEnum.FindByPayGradeID, NewPaygradeID)
+                            PayGrades.DBFind(True, JobPayGradesList.DBFindEnum.PayGradeId, NewPaygradeID)
 
                             ' A pay grade found in the load-time cache is used without this active
                             ' check.
@@ -345,7 +345,7 @@ Public Class ucJobAssignmentKiosk
 
                             'Try to look up the resident from the DB, as the Resident may not be cached since they may join later in the term
                             Dim FEList As New FinancialEntityList
-                            FEList.DBFind(True, FinancialEntityList.DBFindEnum.FindByResidentIDString, Scan, Nothing, False)
+                            FEList.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, Scan, Nothing, False)
 
                             If FEList.Count > 0 AndAlso FEList(0).IsActive Then
                                 'Resident was not cached but was located on the DB

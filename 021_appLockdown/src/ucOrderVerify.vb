@@ -119,7 +119,7 @@ Public Class ucOrderVerify
             If _CustomerEntity IsNot Nothing Then
 
                 Dim Transactions As New TransactionList
-                Transactions.DBFind(True, TransactionList.DBFindEnum.TransactionID, _CustomerEntity.TransactionID)
+                Transactions.DBFind(True, TransactionList.DBFindEnum.TransactionByID, _CustomerEntity.TransactionID)
 
                 Dim tran As Transaction = Transactions(0)
 
@@ -174,7 +174,7 @@ Public Class ucOrderVerify
             If Not _ReceiptMaxAgeReached Then
                 If IsInteger(CustomerEntityID) Or CustomerEntityID = "-1" Then
                     lblPopup.Visible = False
-                    InventoryDetails.DBFind(True, InventoryDetailList.DBFindEnum.CustomerEntityID, CustomerEntityID)
+                    InventoryDetails.DBFind(True, InventoryDetailList.DBFindEnum.ByCustomerEntityID, CustomerEntityID)
                     PickListFilter(InventoryDetails)
                     If InventoryDetails.Count = 0 And CustomerEntityID <> "-1" Then
                         lblPopup.Text = "No items on receipt number " & CustomerEntityID & "."
@@ -212,7 +212,7 @@ Public Class ucOrderVerify
                         ' The display copy is already taken, so this reload changes only
                         ' InventoryDetails. That list then carries the scan counts and is saved by
                         ' CompleteVerification, apart from the rows bound to the grid.
-                        InventoryDetails.DBFind(True, InventoryDetailList.DBFindEnum.CustomerEntityID, CustomerEntityID)
+                        InventoryDetails.DBFind(True, InventoryDetailList.DBFindEnum.ByCustomerEntityID, CustomerEntityID)
                         GoodScan = True
 
                         ' "null" means no scan happened. It recolours rows and updates the
@@ -249,7 +249,7 @@ Public Class ucOrderVerify
             prices = CType(Globals.GlobalSettings.CustomerSitePrices(Globals.GlobalSettings.CustomerSiteDetails.Find(InventoryDetails(0).CustomerSiteID).PriceListID), ProductPriceList)
         End If
         For Each inv As InventoryDetail In InventoryDetails
-            pp = prices.Find(ProductPriceList.FindEnum.ProductID, inv.ProductID)
+            pp = prices.Find(ProductPriceList.FindEnum.ByProductID, inv.ProductID)
             ' The SKU field carries the product's pick-list value so the "SKU = 0" filters below
             ' can tell pick-list lines from the rest.
             inv.SKU = pp.PickList
@@ -339,13 +339,13 @@ Public Class ucOrderVerify
         Dim invprod As InventoryProduct
 
         If IsNumeric(e.Row.Cells("ProductID").Value) Then
-            pr = _Products.Find(ProductList.FindEnum.ProductID, e.Row.Cells("ProductID").Value)
+            pr = _Products.Find(ProductList.FindEnum.ByProductID, e.Row.Cells("ProductID").Value)
 
             If pr Is Nothing Then
                 ' The product cache is reloaded once on a miss. If the product is still missing,
                 ' the screen is closed.
                 _Products.DBFind(True, ProductList.DBFindEnum.AccountProducts, 0)
-                pr = _Products.Find(ProductList.FindEnum.ProductID, e.Row.Cells("ProductID").Value)
+                pr = _Products.Find(ProductList.FindEnum.ByProductID, e.Row.Cells("ProductID").Value)
 
                 If pr Is Nothing Then
                     MsgBox("A referenced product cannot be found.", MsgBoxStyle.Critical)
@@ -354,10 +354,10 @@ Public Class ucOrderVerify
 
             End If
             If pr IsNot Nothing Then
-                invprod = _InventoryProducts.Find(InventoryProductList.FindEnum.ProductID, pr.ProductID)
+                invprod = _InventoryProducts.Find(InventoryProductList.FindEnum.ByProductID, pr.ProductID)
                 If invprod Is Nothing Then
                     _InventoryProducts.DBFind(True, InventoryProductList.DBFindEnum.EntityID, _Inventory.EntityID)
-                    invprod = _InventoryProducts.Find(InventoryProductList.FindEnum.ProductID, pr.ProductID)
+                    invprod = _InventoryProducts.Find(InventoryProductList.FindEnum.ByProductID, pr.ProductID)
 
                     If invprod Is Nothing Then
                         MsgBox("A referenced inventory product cannot be found.", MsgBoxStyle.Critical)
@@ -394,7 +394,7 @@ Public Class ucOrderVerify
         Dim PopupOrBeep As Boolean = False
         _Verified = True
 
-        pu = _ProductUPCs.Find(ProductUPCList.FindEnum.UPC, UPCString)
+        pu = _ProductUPCs.Find(ProductUPCList.FindEnum.ByUPC, UPCString)
 
         gridOrder.Selected.Rows.Clear()
 
@@ -410,7 +410,7 @@ Public Class ucOrderVerify
                         ' The grid is bound to a separate copy, so each counted scan is also added
                         ' to InventoryDetails. That list is the one CompleteVerification saves,
                         ' and a count missing here is lost on save.
-                        InventoryDetails.Find(InventoryDetailList.FindEnum.InventoryDetailID, gridOrder.Rows(i).Cells("InventoryDetailID").Value).QtyShipped += 1
+                        InventoryDetails.Find(InventoryDetailList.FindEnum.ByInventoryDetailID, gridOrder.Rows(i).Cells("InventoryDetailID").Value).QtyShipped += 1
 
                     ElseIf gridOrder.Rows(i).Cells("QtyShipped").Value = gridOrder.Rows(i).Cells("QtyOrdered").Value Then
                         lblPopup.Text = gridOrder.Rows(i).Cells("Short Description").Text & ":  Too many scanned.  Verify amount."
@@ -462,7 +462,7 @@ Public Class ucOrderVerify
 
             If pu IsNot Nothing Then
 
-                Dim p As Product = Globals.GlobalSettings.AllProducts.Find(ProductList.FindEnum.ProductID, pu.ProductID)
+                Dim p As Product = Globals.GlobalSettings.AllProducts.Find(ProductList.FindEnum.ByProductID, pu.ProductID)
                 If p IsNot Nothing Then
                     lblPopup.Text = "Item not on order: " & p.ShortDescription
                 End If
@@ -736,7 +736,7 @@ Public Class ucOrderVerify
         ' Each lookup is cached and repeated only when the cached record belongs to another
         ' transaction or entity.
         If _Invoices.Count < 1 OrElse _Invoices(0).TransactionID <> _CustomerEntity.TransactionID Then
-            _Invoices.DBFind(True, TransactionList.DBFindEnum.TransactionID, _CustomerEntity.TransactionID)
+            _Invoices.DBFind(True, TransactionList.DBFindEnum.TransactionByID, _CustomerEntity.TransactionID)
         End If
 
         If _Invoices.Count > 0 Then
@@ -746,7 +746,7 @@ Public Class ucOrderVerify
 
             If _Customers.Count > 0 Then
                 If _CustomerDetails.Count < 1 OrElse _CustomerDetails(0).EntityID <> _Customers(0).EntityID Then
-                    _CustomerDetails.DBFind(CustomerDetailList.DBFindEnum.EntityID, _Customers(0).EntityID)
+                    _CustomerDetails.DBFind(CustomerDetailList.DBFindEnum.ByEntityID, _Customers(0).EntityID)
                 End If
 
                 If _CustomerDetails.Count > 0 Then
@@ -844,7 +844,7 @@ Public Class ucOrderVerify
         End If
 
         For Each CurrentInventoryDetail In InventoryDetails
-            Pp = PriceList.Find(ProductPriceList.FindEnum.ProductID, CurrentInventoryDetail.ProductID)
+            Pp = PriceList.Find(ProductPriceList.FindEnum.ByProductID, CurrentInventoryDetail.ProductID)
             ' Start over zeroes only non pick-list lines unless pick lists are enabled. The order
             ' ID comes from those lines and stays -1 when none match, which leaves the screen
             ' empty.

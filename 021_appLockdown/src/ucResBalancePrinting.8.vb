@@ -89,6 +89,7 @@ Partial Public Class ucResBalancePrinting
             Report.SubTitle = SubTitle
             ShowReport(Destination, Report, "", 1)
         End If
+        If chkResidentsWithoutSSNorAddress.Checked Then RunMissingTRIPFieldsReport(Destination)
         If chkDebtLetters.Checked Then RunDebtLetterReport(Destination, GetResidents(""), False, #1/1/1900#, Date.Now, _DebtLetterMode)
     End Sub
 
@@ -137,6 +138,25 @@ Partial Public Class ucResBalancePrinting
         Report.Transactions = Payments
         Report.Title = "Old Resident Debt Collection"
         Report.SubTitle = StartDate.ToShortDateString & " to " & EndDate.ToShortDateString & vbCrLf & SubTitle
+        ShowReport(Destination, Report, "", 1)
+    End Sub
+
+    ''' <summary>The residents TRIP cannot take: those without a valid SSN or without a home street address.</summary>
+    Private Sub RunMissingTRIPFieldsReport(ByVal Destination As modPrinting.ViewPrintEnum)
+        Dim SubTitle As String = PrintedSubTitle()
+        Dim Residents As FinancialEntityList = GetResidents(SubTitle)
+        Dim Contacts As New ContactList
+        If Residents.Count > 0 Then Contacts.DBFind(True, ContactList.DBFindEnum.EntityIDList, Residents.BuildEntityIDListString)
+        Dim Missing As New List(Of String) From {"-1"}
+        For Each Resident As FinancialEntity In Residents
+            Contacts.ActivateFilter("EntityID = " & Resident.EntityID & " AND HomeStreet <> ''", "", DataViewRowState.CurrentRows)
+            If Not Resident.IsSSNValid OrElse Contacts.Count = 0 Then Missing.Add(CStr(Resident.EntityID))
+        Next
+        Residents.ActivateFilter("EntityID IN (" & String.Join(",", Missing) & ")", GetFilterString(optSort.CheckedIndex), DataViewRowState.CurrentRows)
+        Dim Report As New rptResidentLocations
+        Report.Residents = Residents
+        Report.Title = "Missing TRIP Fields"
+        Report.SubTitle = SubTitle
         ShowReport(Destination, Report, "", 1)
     End Sub
 

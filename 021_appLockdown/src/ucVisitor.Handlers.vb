@@ -47,7 +47,7 @@ Partial Public Class ucVisitor
     Private Sub LoadUserCombo()
         _UserList = New UserList
         If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CanDoSystemSetup) Then
-            _UserList.DBFind(UserList.DBFindEnum.dbfActiveUserList, 0)
+            _UserList.DBFind(UserList.DBFindEnum.AllActiveUsers, 0)
         Else
             _UserList.DBFind(UserList.DBFindEnum.dbfUserListForFacility, GlobalSettings.CurrentUser.DefaultFacilityID)
         End If

@@ -15,7 +15,7 @@ Public Class ucVisitorReports
         dtEndDate.Value = Today
         Dim Users As New UserList
         If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CanDoSystemSetup) Then
-            Users.DBFind(UserList.DBFindEnum.dbfActiveUserList, 0)
+            Users.DBFind(UserList.DBFindEnum.AllActiveUsers, 0)
         Else
             Users.DBFind(UserList.DBFindEnum.dbfUserListForFacility, GlobalSettings.CurrentUser.DefaultFacilityID)
         End If

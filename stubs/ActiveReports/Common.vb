@@ -127,5 +127,10 @@ Namespace GrapeCity.ActiveReports.Controls
         Public Sub New(radius As Single, topLeft As Single?, topRight As Single?, bottomLeft As Single?, bottomRight As Single?)
             Me.Radius = radius
         End Sub
+
+        ''' <summary>One radius a corner: top left, top right, bottom left, bottom right.</summary>
+        Public Sub New(topLeft As Single?, topRight As Single?, bottomLeft As Single?, bottomRight As Single?)
+            Me.Radius = topLeft.GetValueOrDefault()
+        End Sub
     End Class
 End Namespace
