@@ -142,6 +142,14 @@ Public Class Account
 		' Resident balance liability accounts must be tied to a bank account.
 		If AccountNumber = AccountList.AccountType.LIAB_RESIDENT_BALANCES AndAlso BankAccountID = 0 Then Throw New ArgumentException("Bank account ID cannot be zero for the specified account type: " & CInt(AccountNumber))
 	End Sub
+	''' <summary>
+	''' Takes the account's row out of the list it was loaded into, once its balance has been read
+	''' or posted; nothing is deleted in the database.
+	''' </summary>
+	Public Sub Remove()
+		If _row IsNot Nothing AndAlso _row.RowState <> DataRowState.Detached Then _row.Table.Rows.Remove(_row)
+	End Sub
+
 	Public Function DBAdjust(ByRef Database As clDatabase.Database, ByRef MainTransaction As Transaction, _
 				ByRef CRAccount As Account, ByVal Amount As Long, ByVal Comment As String, ByVal DateWritten As DateTime, ByVal DatePosted As DateTime, _
 				Optional ByVal GUIDReference As String = "", Optional ByVal ReissueNumber As Long = 0, Optional ByVal OrigTransactionID As Long = 0) As Long

@@ -1281,7 +1281,7 @@ Public Class AccountList
     ''' and CreateIfNotFound is set. The created account is not returned; the function has no
     ''' return value.
     ''' </summary>
-    Function DBFindAccount(ByVal ClearRecords As Boolean, ByVal Type As AccountType, ByRef Entity As FinancialEntity, ByRef SecEntity As FinancialEntity, ByVal ExtraID As Long, ByVal BankAccountID As Integer, ByVal CreateIfNotFound As Boolean)
+    Function DBFindAccount(ByVal ClearRecords As Boolean, ByVal Type As AccountType, ByRef Entity As FinancialEntity, ByRef SecEntity As FinancialEntity, ByVal ExtraID As Long, ByVal BankAccountID As Integer, Optional ByVal CreateIfNotFound As Boolean = False)
 
         Dim AccountNumber As Long
         Dim BankID As Integer

@@ -111,7 +111,7 @@ Public Class BankAccount
         Get
             'Cash in transit is an account that holds money that has been taken from transactions but has not arrived in the
             'bank account that is moved in when a CIT report is run.  This account exists on each bank account.
-            Accounts.ActivateFilter("AccountNumber = " & clAccount.LedgerAccountNumbers.CIT)
+            Accounts.ActivateFilter("AccountNumber = " & AccountList.AccountType.ASSET_CASH_IN_TRANSIT)
             Dim a As Account = Accounts(0)
             Accounts.DeactivateFilter()
             Return a
@@ -527,7 +527,7 @@ Public Class BankAccount
         ' is moved into Over/Short. Positive and negative balances go in opposite directions.
         ' The same amounts are moved back on the new bank account near the end.
         If Not IsNothing(debitCardFund) AndAlso Not IsNothing(OverShortFund) Then
-            Dim debitAcc As Account = debitCardFund.GetAccounts.Find(AccountList.AccountType.LIABILITY_CLIENT_DEBIT_CARD, debitCardFund, Nothing, Nothing, BankAccountID)
+            Dim debitAcc As Account = debitCardFund.GetAccounts.Find(AccountList.AccountType.LIAB_FUND_BALANCE, debitCardFund, Nothing, Nothing, BankAccountID)
             debitAmount = debitAcc.Balance
             If debitAmount > 0 Then
                 debitCardFund.BillInternal(Nothing, OverShortFund, debitAmount, "Moving money to Over/Short for Bank Account Conversion", Transaction.BillTypeEnum.SalesFees, BankAccountID)
@@ -536,7 +536,7 @@ Public Class BankAccount
             End If
         End If
         If Not IsNothing(WRDDebitCardFund) AndAlso Not IsNothing(OverShortFund) Then
-            Dim wrdDebitAcc As Account = WRDDebitCardFund.GetAccounts.Find(AccountList.AccountType.LIABILITY_CLIENT_DEBIT_CARD, WRDDebitCardFund, Nothing, Nothing, BankAccountID)
+            Dim wrdDebitAcc As Account = WRDDebitCardFund.GetAccounts.Find(AccountList.AccountType.LIAB_FUND_BALANCE, WRDDebitCardFund, Nothing, Nothing, BankAccountID)
             wrdDebitAmount = wrdDebitAcc.Balance
             If wrdDebitAmount > 0 Then
                 WRDDebitCardFund.BillInternal(Nothing, OverShortFund, wrdDebitAmount, "Moving money to Over/Short for Bank Account Conversion", Transaction.BillTypeEnum.SalesFees, BankAccountID)

@@ -363,7 +363,7 @@ Public Class CashDrawer
                 If GlobalSettings.UserOptions.EnableCashDrawerStashing Then
                     Dim trans As New TransactionList
                     trans.DBFind(False, TransactionList.DBFindEnum.UncountedCashByDrawer, CashDrawerID)
-                    Return trans(0)
+                    Return TransactionList.DBSum(TransactionList.DBSumEnum.UncountedCashByDrawer, CashDrawerID, Nothing, Nothing)
                 Else
                     Return PrimaryAccount.Balance
                 End If
@@ -579,9 +579,9 @@ Public Class CashDrawer
             CountTrans = New Transaction
             CountTrans.PrimaryEntityID = 0
             CountTrans.Type = Transaction.TransactionType.MoneyCount
-            ' Transactions(0) is used as the expected amount here and again in the over/short
+            ' The drawer total of Transactions is the expected amount here and again in the over/short
             ' difference, so both entries rest on the same figure.
-            CountTrans.WriteAmount = Transactions(0)
+            CountTrans.WriteAmount = Transactions.TotalCashDrawerAmount
             CountTrans.ClrAmount = ActualCount
             CountTrans.CashDrawerID = CashDrawerID
             CountTrans.BankAccountID = BankAccount.BankAccountID
@@ -612,11 +612,11 @@ Public Class CashDrawer
             CountTrans.Post(True)
 
             'Create over short transaction
-            If (ActualCount <> Transactions(0)) Then
+            If (ActualCount <> Transactions.TotalCashDrawerAmount) Then
                 ' Expected minus counted, so a shortage comes out positive. An expected 10000 with
                 ' a count of 9950 gives 50, and a count of 10100 gives -100. No over/short entry
                 ' is made when the two match.
-                Dim DiffAmount As Long = Transactions(0) - ActualCount
+                Dim DiffAmount As Long = Transactions.TotalCashDrawerAmount - ActualCount
 
                 Dim OverShortTrans As New Transaction
                 OverShortTrans.PrimaryEntityID = GlobalSettings.UserOptions.OverShortEntityID

@@ -152,7 +152,7 @@ Public Class CashlessResidentsXLS
         ' were posted, the drawer is left alone.
         _TransactionList.DBFind(True, TransactionList.DBFindEnum.UncountedImportsByDrawer, GlobalSettings.CashDrawer.CashDrawerID)
         If _TransactionList.Count > 0 Then
-            GlobalSettings.CashDrawer.CloseDrawer(_TransactionList, _TransactionList(0), "IMPORT " & DateNow, DateNow, DateNow, "")
+            GlobalSettings.CashDrawer.CloseDrawer(_TransactionList, _TransactionList.TotalCashDrawerAmount, "IMPORT " & DateNow, DateNow, DateNow, "")
         End If
     End Function
 

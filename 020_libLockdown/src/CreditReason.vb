@@ -264,9 +264,9 @@ Public Class CreditReason
                 If Not Globals.GlobalSettings.OnsiteCustomer Is Nothing Then
                     ' The onsite customer's own site is never sent its reasons.
                     If fe.EntityID <> Globals.GlobalSettings.OnsiteCustomer.EntityID Then
-                        ' Only customers with a credit reason format other than None receive the
+                        ' Only customers with a credit reason format other than Disabled receive the
                         ' export.
-                        If c.CreditReasonFormat <> clDatabase.CreditReasonEnum.None Then
+                        If c.CreditReasonFormat <> TFCreditReasonIO.CreditReasonFormatEnum.Disabled Then
                             fe.ExportCustomerCreditReasons()
                         End If
                     End If

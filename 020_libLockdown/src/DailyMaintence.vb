@@ -1109,7 +1109,7 @@ Public Class DailyMaintence
                     ' After sorting, the row with the lowest TransactionID is taken as the bag
                     ' transaction, and 0 means nothing to close.
                     tl.ActivateFilter("", "TransactionID ASC")
-                    DrawerBagTransactionID = tl(0)
+                    DrawerBagTransactionID = If(tl.Count > 0, tl(0).TransactionID, 0)
                     If DrawerBagTransactionID <> 0 Then cd.NoSecurityCloseDrawer(tl, DrawerBagTransactionID, "Automatic Cash Drawer Close", DateNow, DateNow, "")
                 End If
             Next

@@ -29,7 +29,7 @@ Partial Public Class DatabaseUpgrade
         Dim KeepReg As Registry = GlobalSettings.Registry
         ' A registry bound to the upgrade database, this station and the chosen facility and user,
         ' so the settings below are written to the database table in that context.
-        GlobalSettings.Registry = New Registry(Database, ApplicationID.NotSet, Facility.Item(0).FacilityID, GlobalSettings.Station.StationID, User.Item(0).UserID)
+        GlobalSettings.Registry = New Registry(Database, 0, Facility.Item(0).FacilityID, GlobalSettings.Station.StationID, User.Item(0).UserID)
         Dim v As Object
         'transfer registry settings to new table and delete from ini file
         v = GlobalSettings.UserOptions.LastResidentImport
@@ -296,7 +296,7 @@ Partial Public Class DatabaseUpgrade
         Facility.DBFind(FacilityList.DBFindEnum.AllActive)
         GlobalSettings.CurrentFacility = Facility.Item(0)
         Dim KeepReg As Registry = GlobalSettings.Registry
-        GlobalSettings.Registry = New Registry(Database, ApplicationID.NotSet, Facility.Item(0).FacilityID, GlobalSettings.Station.StationID, User.Item(0).UserID)
+        GlobalSettings.Registry = New Registry(Database, 0, Facility.Item(0).FacilityID, GlobalSettings.Station.StationID, User.Item(0).UserID)
         Dim v As Object
         ' Read by name with a default of "0", so a site that never had the setting migrates as
         ' "0". As in the 195 step, the value is taken before the priority change and saved again

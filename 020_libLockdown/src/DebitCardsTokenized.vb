@@ -413,7 +413,7 @@ Public Class DebitCardsTokenized
 
         Resident.ReleaseDebitCard(ReleaseTransaction, GlobalSettings.UserOptions.DebitCardLibrary, CardProxy, _
                                                         Address1, Address2, City, State, ZIP, SSN, AccountNumber, Amount, Comment, 0, False, False, Nothing, Nothing, Nothing, _
-                                                        ReleaseTransNum, Contact)
+                                                        ReleaseTransNum, Contact, FinancialEntity.ResidentReleaseType.DebitDisburse)
 
         ' This returns whatever ReleaseDebitCard leaves in ReleaseTransNum, or 0 if it is not set.
         Return ReleaseTransNum

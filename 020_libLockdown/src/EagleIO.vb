@@ -287,7 +287,7 @@ Public Class EagleIO
         ' drawer close.
         tl.DBFind(True, TransactionList.DBFindEnum.UncountedImportsByDrawer, GlobalSettings.CashDrawer.CashDrawerID)
         If tl.Count > 0 Then
-            GlobalSettings.CashDrawer.CloseDrawer(tl, tl.Item(0), "IMPORT " & DateNow, DateNow, DateNow, "")
+            GlobalSettings.CashDrawer.CloseDrawer(tl, tl.TotalCashDrawerAmount, "IMPORT " & DateNow, DateNow, DateNow, "")
         End If
         RaiseEvent ImportComplete()
     End Function

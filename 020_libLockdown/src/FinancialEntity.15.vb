@@ -354,8 +354,8 @@ Partial Public Class FinancialEntity
 
     End Function
 
-    Public Function ReopenEntity(AdmitKit As Boolean, SecondAdmitKit As Boolean) As Int64
-        ' Defaults: booked in today, full reopen and no forced date.
+    Public Function ReopenEntity(Optional AdmitKit As Boolean = False, Optional SecondAdmitKit As Boolean = False) As Int64
+        ' Defaults: no admit kits, booked in today, full reopen and no forced date.
         Return ReopenEntity(AdmitKit, SecondAdmitKit, True)
     End Function
 

@@ -467,7 +467,7 @@ NextCheck:
     End Function
 
 
-    Public Function CreateProperty(ByVal ItemDescription As String, ByVal Amount As Long, ByVal PropertyGroup As Integer, ByVal DateReceived As Date, ByVal Comment As String, ByVal Location1 As String, ByVal Location2 As String, ByVal Location3 As String, ByVal ItemNumber As String, ByRef ResidentPropertyList As ResidentPropertyList, ByVal BatchNo As String, ByVal isImport As Boolean, ByVal Condition As ResidentProperty.PropertyCondition, ByVal VendorEntityID As Integer, ByVal Qty As Integer, ByVal InventoryLocationEntityID As Integer, GUIDReceiveBatch As Guid, GUIDFacilityReceiveBatch As Guid) As Boolean
+    Public Function CreateProperty(ByVal ItemDescription As String, ByVal Amount As Long, ByVal PropertyGroup As Integer, ByVal DateReceived As Date, ByVal Comment As String, ByVal Location1 As String, ByVal Location2 As String, ByVal Location3 As String, ByVal ItemNumber As String, Optional ByRef ResidentPropertyList As ResidentPropertyList = Nothing, Optional ByVal BatchNo As String = "", Optional ByVal isImport As Boolean = False, Optional ByVal Condition As ResidentProperty.PropertyCondition = ResidentProperty.PropertyCondition.Average, Optional ByVal VendorEntityID As Integer = 0, Optional ByVal Qty As Integer = 1, Optional ByVal InventoryLocationEntityID As Integer = 0, Optional GUIDReceiveBatch As Guid = Nothing, Optional GUIDFacilityReceiveBatch As Guid = Nothing) As Boolean
 
         Dim oResidentProperty As ResidentProperty
         Dim oResidentPropertyList As ResidentPropertyList

@@ -500,14 +500,16 @@ Partial Public Class FinancialEntity
 			ByVal InitialAdd As Long,
 			ByVal AddType As Transaction.AddTypeEnum,
 			ByVal IntakeComment As String,
-			ByVal AdmitKit As Boolean,
-			ByVal DateWritten As Date,
-			ByVal DatePosted As Date,
-			ByVal GUIDReference As String,
-			ByVal ReissueNumber As Long,
-			ByVal OrigTransactionID As Long,
-			ByVal SecondAdmitKit As Boolean) As Long
-		' Passes an empty AddItemNumber. All other arguments go through unchanged.
+			Optional ByVal AdmitKit As Boolean = False,
+			Optional ByVal DateWritten As Date = Nothing,
+			Optional ByVal DatePosted As Date = Nothing,
+			Optional ByVal GUIDReference As String = "",
+			Optional ByVal ReissueNumber As Long = 0,
+			Optional ByVal OrigTransactionID As Long = 0,
+			Optional ByVal SecondAdmitKit As Boolean = False) As Long
+		' Passes an empty AddItemNumber, and today for dates left out. All other arguments go through unchanged.
+		If DateWritten = Nothing Then DateWritten = DateNow()
+		If DatePosted = Nothing Then DatePosted = DateNow()
 		Return OpenEntity(Database, InitialAdd, AddType, IntakeComment, AdmitKit, DateWritten, DatePosted, GUIDReference, ReissueNumber, OrigTransactionID, "", SecondAdmitKit)
 	End Function
 	Public Function OpenEntity(ByVal Database As clDatabase.Database,

@@ -9,6 +9,20 @@ Partial Public Class FinancialEntity
     'receipt transaction. Money taken in by CashEntities request
     'is creates a cash receipt created in this financial entity
     '********************************************************
+    ''' <summary>
+    ''' The short form the imports call: a cash receipt (today, when the dates are left out) with no
+    ''' detail, number, fund redirection or work fee.
+    ''' </summary>
+    Public Function CashReceipt(ByVal Database As clDatabase.Database, ByVal MainTransaction As Transaction, ByVal Amount As Long, ByVal Comment As String, _
+     Optional AddType As Transaction.AddTypeEnum = Transaction.AddTypeEnum.Cash, Optional ByVal DateWritten As Date = Nothing, Optional ByVal DatePosted As Date = Nothing, _
+     Optional ByVal GUIDReference As String = "", Optional ByVal ReissueNumber As Long = 0, Optional ByVal OrigTransactionID As Long = 0, _
+     Optional ByVal NoBillPayment As Boolean = False, Optional ByVal PayOffBillIDs() As Long = Nothing, Optional ByVal PayOffGUID As String = "", Optional ByVal OverrideCashDrawerID As Integer = 0) As Long
+        If DateWritten = Nothing Then DateWritten = DateNow()
+        If DatePosted = Nothing Then DatePosted = DateNow()
+        Return CashReceipt(Database, MainTransaction, Amount, Comment, AddType, DateWritten, DatePosted, GUIDReference, ReissueNumber, OrigTransactionID, _
+                           NoBillPayment, PayOffBillIDs, PayOffGUID, OverrideCashDrawerID, Nothing, "", False, 0)
+    End Function
+
     Public Function CashReceipt(ByVal Database As clDatabase.Database, ByVal MainTransaction As Transaction, ByVal Amount As Long, ByVal Comment As String, _
      AddType As Transaction.AddTypeEnum, ByVal DateWritten As Date, ByVal DatePosted As Date, _
      ByVal GUIDReference As String, ByVal ReissueNumber As Long, ByVal OrigTransactionID As Long, _

@@ -349,7 +349,7 @@ Public Class InitialEagleImport
         If Transactions.Count > 0 Then
             GlobalSettings.CashDrawer.CloseDrawer( _
                             Transactions, _
-                            Transactions.Item(0), _
+                            Transactions.TotalCashDrawerAmount, _
                             "IMPORT " & DateNow, _
                             DateNow, _
                             DateNow, _

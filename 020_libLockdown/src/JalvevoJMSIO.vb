@@ -210,7 +210,7 @@ Public Class JalvevoJMSIO
         'see if there are any transactions that werent' counted
         If CurrentTransactions.Count > 0 Then
             'close the drawer with any transactions with count = 0.
-            Globals.GlobalSettings.CashDrawer.CloseDrawer(CurrentTransactions, CurrentTransactions(0), "IMPORT " & DateNow, DateNow(), DateNow(), "")
+            Globals.GlobalSettings.CashDrawer.CloseDrawer(CurrentTransactions, CurrentTransactions.TotalCashDrawerAmount, "IMPORT " & DateNow, DateNow(), DateNow(), "")
         End If
 
 

@@ -8,8 +8,8 @@ Imports libLockdown.ServiceWrappers
 ''' and posts transactions to the accounting service.
 ''' </summary>
 Public Class OMSInterface
-    Private _BookingWS As OMSBookingService.IOMSBookingService
-    Private _AccountingWS As OMSAccountingService.IOMSAccountingService
+    Private _BookingWS As IOMSBookingService
+    Private _AccountingWS As IOMSAccountingService
     Private _ActiveResidents As New FinancialEntityList()
     Private _jailLocation As String
 
@@ -49,7 +49,7 @@ Public Class OMSInterface
         ' is closed only when there are any.
         objTransactions.DBFind(True, TransactionList.DBFindEnum.UncountedImportsByDrawer, GlobalSettings.CashDrawer.CashDrawerID)
         If objTransactions.Count > 0 Then
-            GlobalSettings.CashDrawer.CloseDrawer(objTransactions, objTransactions(0), "IMPORT " & DateNow(),
+            GlobalSettings.CashDrawer.CloseDrawer(objTransactions, objTransactions.TotalCashDrawerAmount, "IMPORT " & DateNow(),
                                                   DateNow(), DateNow(), "")
         End If
     End Sub

@@ -546,6 +546,7 @@ Public Interface IDeductionRule
         Day = 2
         Week = 3
         Month = 4
+        PayPeriod = 5
     End Enum
 
 #End Region

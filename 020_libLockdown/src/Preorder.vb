@@ -276,7 +276,7 @@ Public Class Preorder
 		Dim IsIndigentResident As Boolean = False
 		Dim indigentIndicator As Integer = 0
 		If Me.CheckRestrictions Then
-			Dim ir As InventoryLocation
+			Dim ir As FinancialEntity
 			ir = Globals.GlobalSettings.InventoryLocations.Find(InvProduct.InventoryID)
 			If Globals.GlobalSettings.UserOptions.IndigentItemPurchases Then
 				IsIndigentResident = Resident.IsIndigent

@@ -190,7 +190,7 @@ Public Class PrinebexIO
         Dim tl As New TransactionList
         tl.DBFind(True, TransactionList.DBFindEnum.UncountedImportsByDrawer, GlobalSettings.CashDrawer.CashDrawerID)
         If tl.Count > 0 Then
-            GlobalSettings.CashDrawer.CloseDrawer(tl, tl.Item(0), "IMPORT " & DateNow(), DateNow, DateNow(), vbNullString)
+            GlobalSettings.CashDrawer.CloseDrawer(tl, tl.TotalCashDrawerAmount, "IMPORT " & DateNow(), DateNow, DateNow(), vbNullString)
         End If
     End Function
     Public Function ExportLANDAVELFile(ByRef Invoices As InvoiceList, ByVal streamexport As Stream)

@@ -178,6 +178,13 @@ Public Class RestrictionCheck
     End Function
 
     ''' <summary>
+    ''' The restrictions that match the resident, with the resident's indigent status of today.
+    ''' </summary>
+    Public Function RestrictionMatches(ByVal Resident As FinancialEntity) As RestrictionList
+        Return RestrictionMatches(Resident, Resident.IsIndigent())
+    End Function
+
+    ''' <summary>
     ''' The restrictions that apply to the resident today: those assigned to him and those whose
     ''' rules choose him.
     ''' </summary>

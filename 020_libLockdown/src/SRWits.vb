@@ -97,7 +97,7 @@ Public Class SRWits
         [Imports].DBFind(True, TransactionList.DBFindEnum.UncountedImportsByDrawer, GlobalSettings.CashDrawer.CashDrawerID)
         ' Closing happens only when the import produced uncounted transactions on this drawer.
         If [Imports].Count > 0 Then
-            GlobalSettings.CashDrawer.CloseDrawer([Imports], [Imports].Item(0), "IMPORT " & DateNow(), DateNow(), DateNow(), "")
+            GlobalSettings.CashDrawer.CloseDrawer([Imports], [Imports].TotalCashDrawerAmount, "IMPORT " & DateNow(), DateNow(), DateNow(), "")
         End If
         RaiseEvent ImportComplete()
         Return vbNullString

@@ -158,7 +158,7 @@ Public Class SelridexIO
         ' is left alone when there are none.
         ImportTransactionList.DBFind(True, TransactionList.DBFindEnum.UncountedImportsByDrawer, GlobalSettings.CashDrawer.CashDrawerID)
         If ImportTransactionList.Count > 0 Then
-            GlobalSettings.CashDrawer.CloseDrawer(ImportTransactionList, ImportTransactionList.Item(0), "IMPORT " & DateNow, DateNow, DateNow, "")
+            GlobalSettings.CashDrawer.CloseDrawer(ImportTransactionList, ImportTransactionList.TotalCashDrawerAmount, "IMPORT " & DateNow, DateNow, DateNow, "")
         End If
     End Function
 

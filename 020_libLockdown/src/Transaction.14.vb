@@ -385,6 +385,17 @@ Partial Public Class Transaction
         CollectAllowanceAddVoid = 88101
         CollectAllowanceDisburse = 88200
         CollectAllowanceDisburseVoid = 88201
+        OpenPhoneAccount = 36000
+        ClosePhoneAccount = 36100
+        NewMedia = 36200
+        OldMedia = 36300
+        ResidentReturn = 36400
+        AutoMagOut = 36500
+        AutoDeduction = 36600
+        AutoTransaction = 36700
+        PrepaidPhoneCredit = 36800
+        PrepaidPhoneDebit = 36900
+        BillWriteoff = 37000
 
     End Enum
 
@@ -474,6 +485,17 @@ Partial Public Class Transaction
         WRDebitCardUnload = 65
         WRDirectDepositCardLoad = 66
         WRDirectDepositCardUnload = 67
+        Adjustment = 68
+        AdminAllocation = 69
+        MedicalAllocation = 70
+        ExcessNoChildren = 71
+        KioskBankingFee = 72
+        KioskBankingFee5 = 73
+        KioskSecondBankingFee = 74
+        KioskSecondBankingFee5 = 75
+        SalesFees3 = 76
+        SalesTaxBill = 77
+        TFCorrecTekPayment = 78
     End Enum
 
     Public Enum BondTypes
@@ -518,6 +540,7 @@ Partial Public Class Transaction
         SettlementCheck = 5
         ACH = 6
         Payroll = 7
+        HoldMoney = 8
     End Enum
 
     Public Enum PayrollType

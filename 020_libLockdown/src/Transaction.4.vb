@@ -129,7 +129,7 @@ Partial Public Class Transaction
             Case Else
         End Select
 
-        If _row.TransactionType = TransactionType.CheckOut Then
+        If _row.TransactionType = TransactionType.Check Then
             If _row.CheckPayableTo.Length < 1 Then Throw New System.ArgumentException("Check Pay To must be specified.")
             If _row.CheckNumber < 1 Then Throw New System.ArgumentException("Check number must be specified.")
             ' A nonzero ReissueNumber marks a reissue, which only blocks the number when both
@@ -397,9 +397,9 @@ Partial Public Class Transaction
     End Sub
 
     ''' <summary>
-    ''' Posts against the Savings balance type by default.
+    ''' Posts against the Savings balance type by default; with no argument it is a top-level post.
     ''' </summary>
-    Public Sub Post(ByVal TopLevelPost As Boolean)
+    Public Sub Post(Optional ByVal TopLevelPost As Boolean = True)
         Post(TopLevelPost, ResidentBalanceType.ResidentBalanceTypeEnum.Savings)
     End Sub
 

@@ -231,10 +231,10 @@ Partial Public Class Transaction
         Dim DebitLedger As AccountList = Globals.GlobalSettings.GetAccountList
         Dim CreditLedger As AccountList = Globals.GlobalSettings.GetAccountList
 
-        DebitLedger.DBFindAccount(True, AccountList.AccountType.INCOME_MONEY_COLLECTED, Nothing, Nothing, 0, 0, True)
+        DebitLedger.DBFindAccount(True, AccountList.AccountType.COLLECT_HELD_ALLOWANCE, Nothing, Nothing, 0, 0, True)
         ' RemoteEntityID from the transaction detail selects which site fund transfer account is
         ' credited.
-        CreditLedger.DBFindAccount(True, AccountList.AccountType.INCOME_SITEFUND_TRANSFER, PrimaryEntity, Nothing, Detail.RemoteEntityID, 0, True)
+        CreditLedger.DBFindAccount(True, AccountList.AccountType.COLLECT_RESIDENT_ALLOWANCE, PrimaryEntity, Nothing, Detail.RemoteEntityID, 0, True)
         DBUpdateLedger(Database, DebitLedger(0), CreditLedger(0), WriteAmount, 0)
 
         ' Every routine ends by clearing the lists obtained from GetAccountList and dropping
@@ -253,8 +253,8 @@ Partial Public Class Transaction
         Dim CreditLedger As AccountList = Globals.GlobalSettings.GetAccountList
 
         ' Uses the same two accounts as the Add posting, with debit and credit swapped.
-        DebitLedger.DBFindAccount(True, AccountList.AccountType.INCOME_SITEFUND_TRANSFER, PrimaryEntity, Nothing, Detail.RemoteEntityID, 0, True)
-        CreditLedger.DBFindAccount(True, AccountList.AccountType.INCOME_MONEY_COLLECTED, Nothing, Nothing, 0, 0, True)
+        DebitLedger.DBFindAccount(True, AccountList.AccountType.COLLECT_RESIDENT_ALLOWANCE, PrimaryEntity, Nothing, Detail.RemoteEntityID, 0, True)
+        CreditLedger.DBFindAccount(True, AccountList.AccountType.COLLECT_HELD_ALLOWANCE, Nothing, Nothing, 0, 0, True)
         DBUpdateLedger(Database, DebitLedger(0), CreditLedger(0), WriteAmount, 0)
 
         DebitLedger.Clear() : DebitLedger.PoolLock = False
@@ -301,7 +301,7 @@ Partial Public Class Transaction
 
         ' The cash-on-hand account is found by the drawer's LedgerReference; the bank account is
         ' found by the bank's own LedgerReference.
-        Dim Debit As Account = CDL.Item(0).Accounts.Find(AccountList.AccountType.ASSET_CASH_ON_HAND, Nothing, Nothing, CDL.Item(0).LedgerReference, Bank.BankAccountID, True)
+        Dim Debit As Account = CDL.Item(0).Accounts.Find(AccountList.AccountType.ASSET_CASH_DRAWER, Nothing, Nothing, CDL.Item(0).LedgerReference, Bank.BankAccountID, True)
         Dim Credit As Account = Bank.Accounts.Find(AccountList.AccountType.ASSET_BANK_ACCOUNT, Nothing, Nothing, Bank.LedgerReference, Bank.BankAccountID, True)
         DBUpdateLedger(Database, Debit, Credit, WriteAmount, 0)
 
@@ -317,7 +317,7 @@ Partial Public Class Transaction
         Dim DebitLedger As AccountList = Globals.GlobalSettings.GetAccountList
         Dim CreditLedger As AccountList = Globals.GlobalSettings.GetAccountList
 
-        DebitLedger.DBFindAccount(True, AccountList.AccountType.INCOME_RESIDENT_BALANCES, PrimaryEntity, Nothing, 2, BankAccountID, True)
+        DebitLedger.DBFindAccount(True, AccountList.AccountType.EXPENSE_RESIDENT_INCOME, PrimaryEntity, Nothing, 2, BankAccountID, True)
         CreditLedger.DBFindAccount(True, AccountList.AccountType.LIAB_RESIDENT_BALANCES, PrimaryEntity, Nothing, 1, BankAccountID, True)
         DBUpdateLedger(Database, DebitLedger(0), CreditLedger(0), WriteAmount, 0)
 
@@ -365,13 +365,13 @@ Partial Public Class Transaction
         ' just the bank entry.
         If PrimaryEntity.EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then
             If AccountsReceivable.AccountNumber <> AccountList.AccountType.LIAB_RESIDENT_BALANCES Then Throw New Exception("Bad resident account in PostAdd. Contact technical support.")
-            ReceiptLedger.DBFindAccount(True, AccountList.AccountType.INCOME_RESIDENT_RECEIVED, PrimaryEntity, Nothing, 0, BankAccountID, True)
+            ReceiptLedger.DBFindAccount(True, AccountList.AccountType.EXPENSE_RESIDENT_ACH_INCOME, PrimaryEntity, Nothing, 0, BankAccountID, True)
             DBUpdateLedger(Database, ReceiptLedger(0), AccountsReceivable, WriteAmount, 0)
         End If
 
         If PrimaryEntity.EntityGroup = FinancialEntity.EntityGroupEnum.SiteFund Then
             If AccountsReceivable.AccountNumber <> AccountList.AccountType.LIAB_FUND_BALANCE Then Throw New Exception("Bad resident account in PostAdd. Contact technical support.")
-            ReceiptLedger.DBFindAccount(True, AccountList.AccountType.INCOME_FUND_RECEIVED, PrimaryEntity, Nothing, 0, BankAccountID, True)
+            ReceiptLedger.DBFindAccount(True, AccountList.AccountType.EXPENSE_FUND_ACHRECEIPT, PrimaryEntity, Nothing, 0, BankAccountID, True)
             DBUpdateLedger(Database, ReceiptLedger(0), AccountsReceivable, WriteAmount, 0)
         End If
         AccountsReceivable.Remove()
@@ -418,13 +418,13 @@ Partial Public Class Transaction
         ' Other groups get only the cash entry.
         If PrimaryEntity.EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then
             If ResidentBalanceLedger.AccountNumber <> AccountList.AccountType.LIAB_RESIDENT_BALANCES Then Throw New Exception("Bad resident account in PostAdd. Contact technical support.")
-            ResidentList.DBFindAccount(True, AccountList.AccountType.INCOME_RESIDENT_BALANCES, PrimaryEntity, Nothing, 1, BankAccountID, True)
+            ResidentList.DBFindAccount(True, AccountList.AccountType.EXPENSE_RESIDENT_INCOME, PrimaryEntity, Nothing, 1, BankAccountID, True)
             DBUpdateLedger(Database, ResidentList(0), ResidentBalanceLedger, WriteAmount, 0)
         End If
 
         If PrimaryEntity.EntityGroup = FinancialEntity.EntityGroupEnum.SiteFund Then
             If ResidentBalanceLedger.AccountNumber <> AccountList.AccountType.LIAB_FUND_BALANCE Then Throw New Exception("Bad resident account in PostAdd. Contact technical support.")
-            ResidentList.DBFindAccount(True, AccountList.AccountType.INCOME_FUND_BALANCE, PrimaryEntity, Nothing, 0, BankAccountID, True)
+            ResidentList.DBFindAccount(True, AccountList.AccountType.EXPENSE_FUND_CASHRECEIPT, PrimaryEntity, Nothing, 0, BankAccountID, True)
             DBUpdateLedger(Database, ResidentList(0), ResidentBalanceLedger, WriteAmount, 0)
         End If
 
@@ -477,15 +477,15 @@ Partial Public Class Transaction
         ' The first pair is found by the bank's LedgerReference with no entity. The interest pair
         ' below is found by the primary entity.
         DebitLedger.DBFindAccount(True, AccountList.AccountType.ASSET_BANK_ACCOUNT, Nothing, Nothing, BankLedger(0).LedgerReference, BankAccountID, False)
-        CreditLedger.DBFindAccount(True, AccountList.AccountType.ASSET_BANK_INTEREST_RECEIVABLE, Nothing, Nothing, BankLedger(0).LedgerReference, BankAccountID, False)
+        CreditLedger.DBFindAccount(True, AccountList.AccountType.INCOME_BANK_ACCOUNT, Nothing, Nothing, BankLedger(0).LedgerReference, BankAccountID, False)
 
         DBUpdateLedger(Database, DebitLedger(0), CreditLedger(0), WriteAmount, 0)
 
         ' ------------------------------------------------------------------------------------------------------------------------------------------------
         '  Credit increase Interest Payable
         ' ------------------------------------------------------------------------------------------------------------------------------------------------
-        DebitLedger.DBFindAccount(True, AccountList.AccountType.EXPENSE_INTEREST_PAID, PrimaryEntity, Nothing, 0, BankAccountID, True)
-        CreditLedger.DBFindAccount(True, AccountList.AccountType.LIAB_INTEREST_PAYABLE, PrimaryEntity, Nothing, 0, BankAccountID, True)
+        DebitLedger.DBFindAccount(True, AccountList.AccountType.EXPENSE_FUND_BANKCREDIT, PrimaryEntity, Nothing, 0, BankAccountID, True)
+        CreditLedger.DBFindAccount(True, AccountList.AccountType.LIAB_FUND_BALANCE, PrimaryEntity, Nothing, 0, BankAccountID, True)
 
         DBUpdateLedger(Database, DebitLedger(0), CreditLedger(0), WriteAmount, 0)
 
@@ -502,8 +502,8 @@ Partial Public Class Transaction
         Dim DebitLedger As AccountList = Globals.GlobalSettings.GetAccountList
         Dim CreditLedger As AccountList = Globals.GlobalSettings.GetAccountList
 
-        DebitLedger.DBFindAccount(True, AccountList.AccountType.EXPENSE_INVENTORY_LOCATION, InventoryLocation, Nothing, ProductID, Nothing, True)
-        CreditLedger.DBFindAccount(True, AccountList.AccountType.INVENTORY_LOCATION_ON_ORDER, InventoryLocation, Nothing, ProductID, Nothing, True)
+        DebitLedger.DBFindAccount(True, AccountList.AccountType.INVENTORY_QTY_ONORDER, InventoryLocation, Nothing, ProductID, Nothing, True)
+        CreditLedger.DBFindAccount(True, AccountList.AccountType.INVENTORY_QTY_PURCHASES, InventoryLocation, Nothing, ProductID, Nothing, True)
         ' These are quantity accounts, so the entry is made in Qty rather than WriteAmount.
         DBUpdateLedger(Database, DebitLedger(0), CreditLedger(0), Qty, 0)
 
@@ -522,8 +522,8 @@ Partial Public Class Transaction
 
         ' Uses the accounts of PostPurchaseOrderItem with debit and credit swapped, again posting
         ' Qty.
-        DebitLedger.DBFindAccount(True, AccountList.AccountType.INVENTORY_LOCATION_ON_ORDER, InventoryLocaiton, Nothing, ProductID, Nothing, True)
-        CreditLedger.DBFindAccount(True, AccountList.AccountType.EXPENSE_INVENTORY_LOCATION, InventoryLocaiton, Nothing, ProductID, Nothing, True)
+        DebitLedger.DBFindAccount(True, AccountList.AccountType.INVENTORY_QTY_PURCHASES, InventoryLocaiton, Nothing, ProductID, Nothing, True)
+        CreditLedger.DBFindAccount(True, AccountList.AccountType.INVENTORY_QTY_ONORDER, InventoryLocaiton, Nothing, ProductID, Nothing, True)
         DBUpdateLedger(Database, DebitLedger(0), CreditLedger(0), Qty, 0)
 
         DebitLedger.Clear() : DebitLedger.PoolLock = False
@@ -545,22 +545,22 @@ Partial Public Class Transaction
         Dim CreditLedger As AccountList = Globals.GlobalSettings.GetAccountList
 
         DebitLedger.DBFindAccount(True, AccountList.AccountType.ASSET_INVENTORY, InventoryLocation, Nothing, ProductID, Nothing, True)
-        CreditLedger.DBFindAccount(True, AccountList.AccountType.INCOME_INVENTORY, InventoryLocation, Nothing, ProductID, Nothing, True)
+        CreditLedger.DBFindAccount(True, AccountList.AccountType.INCOME_INVENTORY_RECEIPTS, InventoryLocation, Nothing, ProductID, Nothing, True)
         ' This entry is in WriteAmount. The next two track quantity and unit cost for the same
         ' product and location.
         DBUpdateLedger(Database, DebitLedger(0), CreditLedger(0), WriteAmount, 0)
 
         ' The quantity moves from the expense location account into the location balance, in Qty.
-        DebitLedger.DBFindAccount(True, AccountList.AccountType.INVENTORY_LOCATION_BALANCE, InventoryLocation, Nothing, ProductID, Nothing, True)
-        CreditLedger.DBFindAccount(True, AccountList.AccountType.EXPENSE_INVENTORY_LOCATION, InventoryLocation, Nothing, ProductID, Nothing, True)
+        DebitLedger.DBFindAccount(True, AccountList.AccountType.INVENTORY_QTY_ONHAND, InventoryLocation, Nothing, ProductID, Nothing, True)
+        CreditLedger.DBFindAccount(True, AccountList.AccountType.INVENTORY_QTY_ONORDER, InventoryLocation, Nothing, ProductID, Nothing, True)
         ' Read the unit balance before the quantity entry below is written. Read afterwards, it
         ' would already include Qty and the average cost would be wrong.
         PreviousBalance = DebitLedger(0).Balance
         DBUpdateLedger(Database, DebitLedger(0), CreditLedger(0), Qty, 0)
 
         ' The unit-cost pair is found here, but only a difference is posted to it, further down.
-        DebitLedger.DBFindAccount(True, AccountList.AccountType.EXPENSE_INVENTORY_BOOKING_COST, InventoryLocation, Nothing, ProductID, Nothing, True)
-        CreditLedger.DBFindAccount(True, AccountList.AccountType.INVENTORY_LOCATION_BOOKING_COST, InventoryLocation, Nothing, ProductID, Nothing, True)
+        DebitLedger.DBFindAccount(True, AccountList.AccountType.INVENTORY_AVERAGE_COST, InventoryLocation, Nothing, ProductID, Nothing, True)
+        CreditLedger.DBFindAccount(True, AccountList.AccountType.INVENTORY_AVERAGE_COST_CONTRA, InventoryLocation, Nothing, ProductID, Nothing, True)
         ' Read before any cost entry is written, because the average below starts from it.
         PreviousCost = DebitLedger(0).BalancePrecise
         If PreviousBalance + Qty <> 0 AndAlso PreviousBalance > 0 Then

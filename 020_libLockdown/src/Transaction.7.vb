@@ -90,4 +90,12 @@ Partial Public Class Transaction
         Return Me.Void(ParentVoid, Comment, UseOrigPostDate, DateWritten, DatePosted, GUIDReference, IsCompleteInProgress, RepostTransactions, PerformReposting, VoidDebitTime, False)
     End Function
 
+    ''' <summary>
+    ''' The short form: voided now, under today's dates, with reposting.
+    ''' </summary>
+    Public Function Void(ByVal ParentVoid As Transaction, ByVal Comment As String) As Int64
+        Dim RepostTransactions As New TransactionList
+        Return Me.Void(ParentVoid, Comment, False, Now, Now, "", False, RepostTransactions)
+    End Function
+
 End Class

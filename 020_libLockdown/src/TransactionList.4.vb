@@ -318,7 +318,7 @@ Partial Public Class TransactionList
 
                     ' Value1 may appear on either side of the payment, as primary or as secondary
                     ' entity.
-                    .AddSelectGroup(2)
+                    .AddSelectGroup(2, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
                     .AddSelectParameter("PrimaryEntityID", Value1, , , , 2)
                     .AddSelectParameter("SecEntityID", Value1, , , , 2)
 
@@ -376,7 +376,7 @@ Partial Public Class TransactionList
                     .AddSelectParameter("ScheduledPaymentDate", Value2, ParamTestEnum.LessThanOrEqual, , , 2)
                     .AddSelectParameter("Transactions.TransactionID", Value3, ParamTestEnum.InList, , , 1)
 
-                    .AddSelectGroup(3)
+                    .AddSelectGroup(3, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
                     .AddSelectParameter("PrimaryEntityID", Value4, , , , 3)
                     .AddSelectParameter("SecEntityID", Value4, , , , 3)
 
@@ -447,7 +447,7 @@ Partial Public Class TransactionList
                     ' Group 3 sits under group 2 with no operator given, so its AddType values act
                     ' as alternatives.
                     .AddSelectGroup(3, 2)
-                    .AddSelectGroup(4)
+                    .AddSelectGroup(4, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
 
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.Add, , , , 1)
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.ACHDeposit, , , , 1)
@@ -611,7 +611,7 @@ Partial Public Class TransactionList
                     .AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
                     .AddSelectParameter("PrimaryEntityID", Value1, , , , 1)
                     .AddSelectParameter("SecEntityID", Value1, , , , 1)
-                    .AddSelectGroup(2)
+                    .AddSelectGroup(2, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.BillPayment, , , , 2)
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.BillPaymentVoid, , , , 2)
                     ' The DateWritten test is strictly greater than Value2, so a payment written

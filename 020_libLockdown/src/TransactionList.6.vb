@@ -266,14 +266,14 @@ Partial Public Class TransactionList
             If OriginalList.Count > 0 Then
                 ParentList.DBFind(True, DBFindEnum.TransactionIDInList, OriginalList.BuildParentTransIDList)
                 'Remove the ones not really Hold Transactions
-                ParentList.ActivateFilter("TransactionType = " & Transaction.TransactionType.HoldMoney & _
-                                          " OR (TransactionType = " & Transaction.TransactionType.AddMoney & " AND AddType = " & AddMoneyRecord.AddTypeEnum.HoldMoney & ")", "", DataViewRowState.CurrentRows)
+                ParentList.ActivateFilter("TransactionType = " & Transaction.TransactionType.HeldFundsXFER & _
+                                          " OR (TransactionType = " & Transaction.TransactionType.Add & " AND AddType = " & Transaction.AddTypeEnum.HoldMoney & ")", "", DataViewRowState.CurrentRows)
 
                 If ParentList.Count > 0 Then
                     ' The parents are copied with the same hold filter, so
                     ' BuildTransactionIDList on the copy sees only hold transactions.
-                    ParentList.CopyInto(ParentDetailList.BaseDataset, "TransactionType = " & Transaction.TransactionType.HoldMoney & _
-                                          " OR (TransactionType = " & Transaction.TransactionType.AddMoney & " AND AddType = " & AddMoneyRecord.AddTypeEnum.HoldMoney & ")", DataViewRowState.CurrentRows)
+                    ParentList.CopyInto(ParentDetailList.BaseDataset, "TransactionType = " & Transaction.TransactionType.HeldFundsXFER & _
+                                          " OR (TransactionType = " & Transaction.TransactionType.Add & " AND AddType = " & Transaction.AddTypeEnum.HoldMoney & ")", DataViewRowState.CurrentRows)
                     'Find the Original Transactions for the Parent Transactions
                     OriginalList.ActivateFilter("ParentTransactionID IN " & ParentDetailList.BuildTransactionIDList, "", DataViewRowState.CurrentRows)
                     'Now find The Hold Releases for those Original transactions

@@ -304,7 +304,7 @@ Partial Public Class UnitTest
         'Clear all events
 
         'Clear any debit time mock events
-        For Each sampleMock As libDebitCards.IDebitTimeMock In libLockdown.ServiceWrappers.DebitTimeMocks
+        For Each sampleMock As libLockdown.IDebitTimeMock In libLockdown.ServiceWrappers.DebitTimeMocks
             ' Handlers are removed from every registered mock, so this instance gets no more
             ' DebitTimePurchased events and the mocks no longer hold a reference to it.
             RemoveHandler sampleMock.DebitTimePurchased, AddressOf DebitTimePurchased

@@ -532,17 +532,17 @@ Partial Public Class UnitTest
         ''' <summary>
         ''' Returns Nothing when no information has been stored for the resident.
         ''' </summary>
-        Public Shared Function GetInmateInformation(ResidentID As String) As libDebitCards.IDebitTimeResident
+        Public Shared Function GetInmateInformation(ResidentID As String) As libLockdown.IDebitTimeResident
             Dim output As IDebitTimeResident = Nothing
             If InmateDebitInformation.Contains(ResidentID) Then
-                output = CType(InmateDebitInformation(ResidentID), libDebitCards.IDebitTimeResident)
+                output = CType(InmateDebitInformation(ResidentID), libLockdown.IDebitTimeResident)
             End If
             Return output
         End Function
         ''' <summary>
         ''' Storing information for a resident again replaces the earlier entry.
         ''' </summary>
-        Public Shared Sub AddInmateInformation(ResidentID As String, Inmate As libDebitCards.IDebitTimeResident)
+        Public Shared Sub AddInmateInformation(ResidentID As String, Inmate As libLockdown.IDebitTimeResident)
             If InmateDebitInformation.Contains(ResidentID) Then
                 InmateDebitInformation(ResidentID) = Inmate
             Else

@@ -156,7 +156,7 @@ Public Class WITS
         ' passed as the reference transaction.
         TransactionList.DBFind(True, TransactionList.DBFindEnum.UncountedImportsByDrawer, GlobalSettings.CashDrawer.CashDrawerID)
         If TransactionList.Count > 0 Then
-            GlobalSettings.CashDrawer.CloseDrawer(TransactionList, TransactionList(0), "IMPORT " & modMisc.DateNow, modMisc.DateNow, modMisc.DateNow, "")
+            GlobalSettings.CashDrawer.CloseDrawer(TransactionList, TransactionList.TotalCashDrawerAmount, "IMPORT " & modMisc.DateNow, modMisc.DateNow, modMisc.DateNow, "")
         End If
 
     End Function

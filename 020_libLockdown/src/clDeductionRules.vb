@@ -1,4 +1,3 @@
-Imports libLockdown.IDeductionRule
 Imports libLockdown.DeductionRule
 ''' <summary>
 ''' Deducts RuleAmount once per call, subject to OverageHandlingType.
@@ -83,9 +82,9 @@ Public Class FixedAmountDeduction
     Public Function CalculateDeduction(GrossAmount As Integer, NetAmount As Integer, ByRef TotalDeductions As Integer, IntervalHash As Hashtable) As Integer Implements IDeductionRule.CalculateDeduction
         Dim AdjustedIncomeAmount As Integer = 0
         Select Case _IncomeType
-            Case IncomeTypeEnum.Net
+            Case IDeductionRule.IncomeTypeEnum.Net
                 AdjustedIncomeAmount = NetAmount - TotalDeductions
-            Case IncomeTypeEnum.Gross
+            Case IDeductionRule.IncomeTypeEnum.Gross
                 ' A zero GrossAmount falls back to NetAmount.
                 If GrossAmount = 0 Then
                     AdjustedIncomeAmount = NetAmount
@@ -94,7 +93,7 @@ Public Class FixedAmountDeduction
                 End If
             ' An Unspecified income type throws even though this rule's amount does not depend
             ' on income.
-            Case IncomeTypeEnum.Unspecified
+            Case IDeductionRule.IncomeTypeEnum.Unspecified
                 Throw New System.NotImplementedException
         End Select
         ' What is left of net income after earlier rules: NetAmount 10000 with TotalDeductions
@@ -106,15 +105,15 @@ Public Class FixedAmountDeduction
         ' nothing unless the full amount fits. If earlier deductions already exceed NetAmount,
         ' No_Debt returns the negative remainder.
         Select Case _OverageHandlingType
-            Case OverageHandlingTypeEnum.Debt
+            Case IDeductionRule.OverageHandlingTypeEnum.Debt
                 DeductionAmount = _RuleAmount
-            Case OverageHandlingTypeEnum.No_Debt
+            Case IDeductionRule.OverageHandlingTypeEnum.No_Debt
                 If RuleAdjustedNetAmount - _RuleAmount < 0 Then
                     DeductionAmount = RuleAdjustedNetAmount
                 Else
                     DeductionAmount = _RuleAmount
                 End If
-            Case OverageHandlingTypeEnum.Ignore
+            Case IDeductionRule.OverageHandlingTypeEnum.Ignore
                 If RuleAdjustedNetAmount - RuleAmount < 0 Then
                     DeductionAmount = 0
                 Else
@@ -211,15 +210,15 @@ Public Class FixedAmountIntervalDeduction
     Public Function CalculateDeduction(GrossAmount As Integer, NetAmount As Integer, ByRef TotalDeductions As Integer, IntervalHash As Hashtable) As Integer Implements IDeductionRule.CalculateDeduction
         Dim AdjustedIncomeAmount As Integer = 0
         Select Case _IncomeType
-            Case IncomeTypeEnum.Net
+            Case IDeductionRule.IncomeTypeEnum.Net
                 AdjustedIncomeAmount = NetAmount - TotalDeductions
-            Case IncomeTypeEnum.Gross
+            Case IDeductionRule.IncomeTypeEnum.Gross
                 If GrossAmount = 0 Then
                     AdjustedIncomeAmount = NetAmount
                 Else
                     AdjustedIncomeAmount = GrossAmount
                 End If
-            Case IncomeTypeEnum.Unspecified
+            Case IDeductionRule.IncomeTypeEnum.Unspecified
                 Throw New System.NotImplementedException
         End Select
         Dim RuleAdjustedNetAmount As Integer = NetAmount - TotalDeductions
@@ -230,7 +229,7 @@ Public Class FixedAmountIntervalDeduction
         ' A missing count for the interval type, IntervalType None, a non-positive
         ' IntervalLength or a non-positive count all give 0. In those cases RuleMinimum is not
         ' applied.
-        If IntervalHash(_IntervalType) Is Nothing OrElse IntervalType = IntervalTypeEnum.None Then
+        If IntervalHash(_IntervalType) Is Nothing OrElse IntervalType = IDeductionRule.IntervalTypeEnum.None Then
             IntervalDeductionAmount = 0
         ElseIf _IntervalLength <= 0 OrElse IntervalHash(_IntervalType) <= 0 Then
             IntervalDeductionAmount = 0
@@ -246,15 +245,15 @@ Public Class FixedAmountIntervalDeduction
         Dim DeductionAmount As Integer
         ' Same overage handling as FixedAmountDeduction, applied to the interval amount.
         Select Case _OverageHandlingType
-            Case OverageHandlingTypeEnum.Debt
+            Case IDeductionRule.OverageHandlingTypeEnum.Debt
                 DeductionAmount = IntervalDeductionAmount
-            Case OverageHandlingTypeEnum.No_Debt
+            Case IDeductionRule.OverageHandlingTypeEnum.No_Debt
                 If RuleAdjustedNetAmount - IntervalDeductionAmount < 0 Then
                     DeductionAmount = RuleAdjustedNetAmount
                 Else
                     DeductionAmount = IntervalDeductionAmount
                 End If
-            Case OverageHandlingTypeEnum.Ignore
+            Case IDeductionRule.OverageHandlingTypeEnum.Ignore
                 If RuleAdjustedNetAmount - IntervalDeductionAmount < 0 Then
                     DeductionAmount = 0
                 Else
@@ -348,18 +347,18 @@ Public Class PercentageAmountDeduction
     Public Function CalculateDeduction(GrossAmount As Integer, NetAmount As Integer, ByRef TotalDeductions As Integer, IntervalHash As Hashtable) As Integer Implements IDeductionRule.CalculateDeduction
         Dim AdjustedIncomeAmount As Integer = 0
         Select Case _IncomeType
-            Case IncomeTypeEnum.Net
+            Case IDeductionRule.IncomeTypeEnum.Net
                 ' Net income here is reduced by earlier deductions, so the result depends on
                 ' the order in which rules run.
                 AdjustedIncomeAmount = NetAmount - TotalDeductions
-            Case IncomeTypeEnum.Gross
+            Case IDeductionRule.IncomeTypeEnum.Gross
                 ' A zero GrossAmount falls back to NetAmount.
                 If GrossAmount = 0 Then
                     AdjustedIncomeAmount = NetAmount
                 Else
                     AdjustedIncomeAmount = GrossAmount
                 End If
-            Case IncomeTypeEnum.Unspecified
+            Case IDeductionRule.IncomeTypeEnum.Unspecified
                 Throw New System.NotImplementedException
         End Select
         Dim RuleAdjustedNetAmount As Integer = NetAmount - TotalDeductions
@@ -374,15 +373,15 @@ Public Class PercentageAmountDeduction
         ' Debt deducts the full amount, No_Debt deducts at most what is left of net, and
         ' Ignore deducts nothing unless the full amount fits.
         Select Case _OverageHandlingType
-            Case OverageHandlingTypeEnum.Debt
+            Case IDeductionRule.OverageHandlingTypeEnum.Debt
                 DeductionAmount = RoundedPercentageAMount
-            Case OverageHandlingTypeEnum.No_Debt
+            Case IDeductionRule.OverageHandlingTypeEnum.No_Debt
                 If RuleAdjustedNetAmount - RoundedPercentageAMount < 0 Then
                     DeductionAmount = RuleAdjustedNetAmount
                 Else
                     DeductionAmount = RoundedPercentageAMount
                 End If
-            Case OverageHandlingTypeEnum.Ignore
+            Case IDeductionRule.OverageHandlingTypeEnum.Ignore
                 If RuleAdjustedNetAmount - RoundedPercentageAMount < 0 Then
                     DeductionAmount = 0
                 Else
@@ -474,17 +473,17 @@ Public Class PercentageMinimumAmountRule
     Public Function CalculateDeduction(GrossAmount As Integer, NetAmount As Integer, ByRef TotalDeductions As Integer, IntervalHash As Hashtable) As Integer Implements IDeductionRule.CalculateDeduction
         Dim AdjustedIncomeAmount As Integer = 0
         Select Case _IncomeType
-            Case IncomeTypeEnum.Net
+            Case IDeductionRule.IncomeTypeEnum.Net
                 ' Net income is reduced by earlier deductions, so the order in which rules run
                 ' changes the percentage base.
                 AdjustedIncomeAmount = NetAmount - TotalDeductions
-            Case IncomeTypeEnum.Gross
+            Case IDeductionRule.IncomeTypeEnum.Gross
                 If GrossAmount = 0 Then
                     AdjustedIncomeAmount = NetAmount
                 Else
                     AdjustedIncomeAmount = GrossAmount
                 End If
-            Case IncomeTypeEnum.Unspecified
+            Case IDeductionRule.IncomeTypeEnum.Unspecified
                 Throw New System.NotImplementedException
         End Select
         Dim RuleAdjustedNetAmount As Integer = NetAmount - TotalDeductions
@@ -499,15 +498,15 @@ Public Class PercentageMinimumAmountRule
         ' If earlier deductions already exceed NetAmount, No_Debt returns the negative
         ' remainder.
         Select Case _OverageHandlingType
-            Case OverageHandlingTypeEnum.Debt
+            Case IDeductionRule.OverageHandlingTypeEnum.Debt
                 DeductionAmount = RoundedPercentageAMount
-            Case OverageHandlingTypeEnum.No_Debt
+            Case IDeductionRule.OverageHandlingTypeEnum.No_Debt
                 If RuleAdjustedNetAmount - RoundedPercentageAMount < 0 Then
                     DeductionAmount = RuleAdjustedNetAmount
                 Else
                     DeductionAmount = RoundedPercentageAMount
                 End If
-            Case OverageHandlingTypeEnum.Ignore
+            Case IDeductionRule.OverageHandlingTypeEnum.Ignore
                 If RuleAdjustedNetAmount - RoundedPercentageAMount < 0 Then
                     DeductionAmount = 0
                 Else

@@ -213,7 +213,7 @@ Public Class clSouthernCashlessResidents
         Dim _TransactionList As New TransactionList
         _TransactionList.DBFind(True, TransactionList.DBFindEnum.UncountedImportsByDrawer, GlobalSettings.CashDrawer.CashDrawerID)
         If _TransactionList.Count > 0 Then
-            GlobalSettings.CashDrawer.CloseDrawer(_TransactionList, _TransactionList(0), "IMPORT " & DateNow, DateNow, DateNow, "")
+            GlobalSettings.CashDrawer.CloseDrawer(_TransactionList, _TransactionList.TotalCashDrawerAmount, "IMPORT " & DateNow, DateNow, DateNow, "")
         End If
     End Function
 

@@ -169,11 +169,11 @@ Public Class TelmatePhoneServiceWrapper
         Return _WS.DebitRefund(AuthObject, ResidentID, CInt(InterfaceTransactionID))
     End Function
 
-    Public Function SynchronizeAccounts(ByVal AuthObject As AuthObject, ByVal EntityObject() As EntityObject) As ResponseObject() Implements ITelmatePhoneService.SynchronizeAccounts
+    Public Function SynchronizeAccounts(ByVal AuthObject As AuthObject, ByVal EntityObject() As TelmatePhoneInterfaceWS.EntityObject) As ResponseObject() Implements ITelmatePhoneService.SynchronizeAccounts
         Return _WS.SynchronizeAccounts(AuthObject, EntityObject)
     End Function
 
-    Public Function UpdateAccount(ByVal AuthObject As AuthObject, ByVal EntityObject As EntityObject) As ResponseObject Implements ITelmatePhoneService.UpdateAccount
+    Public Function UpdateAccount(ByVal AuthObject As AuthObject, ByVal EntityObject As TelmatePhoneInterfaceWS.EntityObject) As ResponseObject Implements ITelmatePhoneService.UpdateAccount
         Return _WS.UpdateAccount(AuthObject, EntityObject)
     End Function
 

@@ -70,7 +70,7 @@ Namespace Global.libLockdown
 		''' <param name="DateWritten">the date the disbursement was given</param>
 		''' <param name="DatePosted">The date to post the transaction, so if you cash a check a 01/01/2018 and enter it into the system on 03/01/2018 the date written would be the earlier date and the date posted would be the later date.</param>
 		''' <returns>The transactionid</returns>
-		Public Function CashDisbursement(Database As clDatabase.Database, MainTransaction As Transaction, Amount As Long, Comment As String, IgnoreDebt As Boolean, DateWritten As Date, DatePosted As Date, GUIDReference As String, ReissueNumber As Long, OrigTransactionID As Long, IgnoreNSF As Boolean) As Long
+		Public Function CashDisbursement(Database As clDatabase.Database, MainTransaction As Transaction, Amount As Long, Comment As String, IgnoreDebt As Boolean, DateWritten As Date, DatePosted As Date, Optional GUIDReference As String = "", Optional ReissueNumber As Long = 0, Optional OrigTransactionID As Long = 0, Optional IgnoreNSF As Boolean = False) As Long
 			Dim Trans As Transaction
 			Dim TransactionID As Long
 			Dim AmountShort As Long
@@ -313,14 +313,14 @@ Namespace Global.libLockdown
 					Select Case Type
 
 						Case ResidentGroupReleaseType.CheckDisburse
-							Resident.ReleaseResidentOrig(libLockdown.FinancialEntity.ResidentReleaseType.CheckDisbursement, "", "", 0, 0, False,
+							Resident.ReleaseResidentOrig(libLockdown.FinancialEntity.ResidentReleaseType.CheckDisburse, "", "", 0, 0, False,
 							ItemCount, SavingsItemCount, False, DateWritten, DatePosted, "", 0, 0, Nothing, ReleaseAmount, SavingsReleaseAmount, CollectionFund,
 							MainTransaction.TransactionID, 0, "", "", CreateTransactionDetail, Address, City, State, ZipCode, VendorID, StateID, SocialSecurityNumber, InstitutionName, "", "", ReleaseText, False, False, IgnoreDebt, False, Nothing, Nothing, ReleaseText2, False, False)
 							ResidentCount += ReleaseAmount
 							SavingsCashAmount += SavingsReleaseAmount
 						Case ResidentGroupReleaseType.CashDisburse
 
-							Resident.ReleaseResidentOrig(libLockdown.FinancialEntity.ResidentReleaseType.CashDisbursement, "", "", 0, 0, False,
+							Resident.ReleaseResidentOrig(libLockdown.FinancialEntity.ResidentReleaseType.CashDisburse, "", "", 0, 0, False,
 							SavingsItemCount, ItemCount, False, DateWritten, DatePosted, "", 0, 0, Nothing, ReleaseAmount, SavingsReleaseAmount, CollectionFund, MainTransaction.TransactionID, 0, "", "", CreateTransactionDetail, Address, City, State, ZipCode, VendorID, StateID, SocialSecurityNumber, InstitutionName, "", "", ReleaseText, False, False, IgnoreDebt, False, Nothing, Nothing, ReleaseText2, False, False)
 							ResidentCount += ReleaseAmount
 							SavingsCashAmount += SavingsReleaseAmount
@@ -333,7 +333,7 @@ Namespace Global.libLockdown
 						' NoDisburse releases each resident but adds nothing to the totals, so no
 						' group payment follows.
 						Case ResidentGroupReleaseType.NoDisburse
-							Resident.ReleaseResidentOrig(libLockdown.FinancialEntity.ResidentReleaseType.NoDisbursement, "", "", 0, 0, False,
+							Resident.ReleaseResidentOrig(libLockdown.FinancialEntity.ResidentReleaseType.NoDisburse, "", "", 0, 0, False,
 							 SavingsItemCount, ItemCount, False, DateWritten, DatePosted, "", 0, 0, Nothing, ReleaseAmount, SavingsReleaseAmount, CollectionFund,
 							MainTransaction.TransactionID, 0, "", "", CreateTransactionDetail, Address, City, State, ZipCode, VendorID, StateID, SocialSecurityNumber, InstitutionName, "", "", ReleaseText, False, False, IgnoreDebt, False, Nothing, Nothing, ReleaseText2, False, False)
 						Case Else
