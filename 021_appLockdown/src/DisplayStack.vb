@@ -288,7 +288,7 @@ Public Class DisplayStack
             Case DisplayScreenEnum.BondListing : Return New ucBondListing
             Case DisplayScreenEnum.BondPrinting : Return New ucBondPrinting
             Case DisplayScreenEnum.BondSweep : Return New ucBondSweep
-            Case DisplayScreenEnum.BondSweepAdvanced : Return CreateByName("ucBondSweepAdvanced")
+            Case DisplayScreenEnum.BondSweepAdvanced : Return New ucBondSweepAdvanced
             Case DisplayScreenEnum.CashDrawer : Return New ucCashDrawer
             Case DisplayScreenEnum.CashDrawerPrint : Return New ucCashDrawerPrint
             Case DisplayScreenEnum.CheckDesigner : Return New ucCheckDesigner
@@ -379,7 +379,7 @@ Public Class DisplayStack
             Case DisplayScreenEnum.WorkReleasePayments : Return New ucWorkReleasePayment
             Case DisplayScreenEnum.WorkReleaseReports : Return New ucWorkReleaseReports
             Case DisplayScreenEnum.WorkReleaseSchedule : Return New ucWorkReleaseSchedule
-            Case DisplayScreenEnum.WRDebitCardLoad : Return CreateByName("ucWRDebitCardLoad")
+            Case DisplayScreenEnum.WRDebitCardLoad : Return New ucWRDebitCardLoad
             Case Else
                 Throw New ArgumentOutOfRangeException("Screen", Screen, "Unknown screen.")
         End Select

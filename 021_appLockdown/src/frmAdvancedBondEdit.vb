@@ -36,7 +36,7 @@ Public Class frmAdvancedBondEdit
             Me.DialogResult = System.Windows.Forms.DialogResult.Abort
         Else
             Dim dList As New libLockdown.TransactionDetailList
-            dList.DBFind(True, libLockdown.TransactionDetailList.DBFindEnum.FinancialTransactionID, _Bond.TransactionID)
+            dList.DBFind(True, libLockdown.TransactionDetailList.DBFindEnum.ByTransactionID, _Bond.TransactionID)
 
             If dList.Count = 0 Then
                 MessageBox.Show("Could not find detail record for bond")
@@ -91,7 +91,7 @@ Public Class frmAdvancedBondEdit
                 _Bond = mtList.Item(0)
 
                 Dim mdList = New libLockdown.TransactionDetailList
-                mdList.DBFind(True, libLockdown.TransactionDetailList.DBFindEnum.FinancialTransactionID, iID)
+                mdList.DBFind(True, libLockdown.TransactionDetailList.DBFindEnum.ByTransactionID, iID)
                 _Detail = mdList(0)
 
             End If

@@ -57,7 +57,7 @@ Public Class frmBondCancel
         ' Shown as "Cancel" but stored as CancelledNoReceipts.
         nitm.DisplayText = "Cancel"
 
-        nitm.DataValue = BondStatuses.CancelledNoReceipts
+        nitm.DataValue = BondStatuses.Cancelled
         cmbCancelReason.Items.Add(nitm)
 
         nitm = New Infragistics.Win.ValueListItem

@@ -74,7 +74,7 @@ Public Class frmBondContactEdit
         If Contact.Type = Contact.ContactType.Primary Then
             Dim cs As New ContactList
 
-            cs.DBFind(ContactList.DBFindEnum.dbfByEntityTyp, Contact.EntityID, Contact.ContactType.Primary)
+            cs.DBFind(ContactList.DBFindEnum.ByEntityIDAndType, Contact.EntityID, Contact.ContactType.Primary)
 
             For Each c As Contact In cs
                 If c.ContactID <> Contact.ContactID Then

@@ -30,7 +30,7 @@ Public Class frmBondEdit
 
             Dim tdl As New TransactionDetailList()
 
-            tdl.DBFind(True, TransactionDetailList.DBFindEnum.Find_TD_TransactionID, value.TransactionID)
+            tdl.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, value.TransactionID)
 
             If tdl.Count > 0 Then
                 _BondDetail = tdl(0)
@@ -87,7 +87,7 @@ Public Class frmBondEdit
             afResident.Enabled = False
         End If
 
-        If Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.Bonds_Modify) Then
+        If Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.BondEdit) Then
             cmdSave.Enabled = False
         End If
 
@@ -200,7 +200,7 @@ Public Class frmBondEdit
         Dim vli As ValueListItem
 
         ' _BondFund must be set before this is called, since its EntityID drives the lookup.
-        cl.DBFind(ContactList.DBFindEnum.Find_Cont_BondFundID, _BondFund.EntityID)
+        cl.DBFind(ContactList.DBFindEnum.ByEntityID, _BondFund.EntityID)
 
         cmbContacts.Items.Clear()
         For Each c In cl
@@ -608,7 +608,7 @@ Public Class frmBondEdit
     Private Sub lblChangeAmount_Click(sender As System.Object, e As System.EventArgs) Handles lblChangeAmount.Click
         If _Bond IsNot Nothing Then
             Dim tlist As New TransactionList
-            tlist.DBFind(True, TransactionList.DBFindEnum.Find_Trns_TransactionFamily, _Bond.TransactionID)
+            tlist.DBFind(True, TransactionList.DBFindEnum.ChildTransactions, _Bond.TransactionID)
             If _Bond.ClrAmount <> 0 Or tlist.Count > 0 Then
                 MessageBox.Show("The amount cannot be changed on a Bond that has been paid or had a payment applied.  You must void the original bond and create a new one to change the amount. ", "Cannot Edit Amount", MessageBoxButtons.OK)
                 Return
@@ -637,7 +637,7 @@ Public Class frmBondEdit
         ' is voided, or is not Outstanding. Each refusal puts the stored value back.
         If _Bond IsNot Nothing AndAlso _BondDetail.BondPercentDeposit <> chkTenPercentDeposit.Checked Then
             Dim tlist As New TransactionList
-            tlist.DBFind(True, TransactionList.DBFindEnum.Find_Trns_TransactionFamily, _Bond.TransactionID)
+            tlist.DBFind(True, TransactionList.DBFindEnum.ChildTransactions, _Bond.TransactionID)
             If _Bond.ClrAmount <> 0 Or tlist.Count > 0 Then
                 MessageBox.Show("The 10% deposit value cannot be changed on a bond that has had payments received.  ", "Cannot Edit Amount", MessageBoxButtons.OK)
                 chkTenPercentDeposit.Checked = _BondDetail.BondPercentDeposit

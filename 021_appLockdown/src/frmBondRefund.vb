@@ -51,14 +51,14 @@ Public Class frmBondRefund
             _BondAgency = Entities(1)
 
             Dim PreviousRefundDetailsTransIDs As New TransactionDetailList
-            PreviousRefundDetailsTransIDs.DBFind(True, TransactionDetailList.DBFindEnum.RefundBondID, _Bond.TransactionID)
-            _PreviousRefunds.DBFind(True, TransactionList.DBFindEnum.BondRefundMainIDs, PreviousRefundDetailsTransIDs.BuildTransactionIDList)
+            PreviousRefundDetailsTransIDs.DBFind(True, TransactionDetailList.DBFindEnum.ByRefundedBondID, _Bond.TransactionID)
+            _PreviousRefunds.DBFind(True, TransactionList.DBFindEnum.TransactionIDInList, PreviousRefundDetailsTransIDs.BuildTransactionIDList)
 
             'Get bond disbursements that deducted money from the bond
             _BondPayments.DBFind(True, TransactionList.DBFindEnum.BondDisbursedIDs, _Bond.TransactionID)
             _BondPayments.LoadDetailList()
             'Get the usermoney funding for the bond disbursement transactions
-            _BondPaymentFundingTransactions.DBFind(True, TransactionList.DBFindEnum.ParentTransIDs, _BondPayments.BuildParentTransIDList)
+            _BondPaymentFundingTransactions.DBFind(True, TransactionList.DBFindEnum.TransactionIDInList, _BondPayments.BuildParentTransIDList)
             _BondPaymentFundingTransactions.LoadDetailList()
 
             ' The check defaults to what is left on the bond, e.g. ClrAmount 5000 with
@@ -116,9 +116,9 @@ Public Class frmBondRefund
         Dim RefundType As Transaction.CheckTypes
         Select Case _Mode
             Case Modes.Forfeit
-                RefundType = Transaction.CheckTypes.Forfeit
+                RefundType = Transaction.CheckTypes.BondForfeiture
             Case Modes.Refund
-                RefundType = Transaction.CheckTypes.Refund
+                RefundType = Transaction.CheckTypes.BondRefund
             Case Else
                 Throw New Exception("Invalid Bond Refund Mode")
         End Select

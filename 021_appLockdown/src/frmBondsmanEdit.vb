@@ -107,7 +107,7 @@ Public Class frmBondsmanEdit
             _Entity.Name = txtFundName.Text
             _Entity.CollectPercent = 0
             _Entity.CollectPercentInitial = 0 '* measure not used
-            _Entity.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.egrpBond
+            _Entity.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Bondsman
             _Entity.IsBondFund = False ' no longer relavant with new fund relationship
             _Entity.IsActive = chkActive.Checked
 

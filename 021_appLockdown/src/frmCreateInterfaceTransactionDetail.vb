@@ -45,12 +45,12 @@ Public Class frmCreateInterfaceTransactionDetail
         'Load Interface Codes Used For Creating
         Item = New ValueListItem
         Item.DisplayText = "Web Deposit"
-        Item.DataValue = InterfaceTransactionDetail.InterfaceCodes.WebDeposit
+        Item.DataValue = InterfaceTransactionDetail.InterfaceCodes.LockdownWebDeposits
         cmbType.Items.Add(Item)
 
         Item = New ValueListItem
         Item.DisplayText = "Giftcard Deposit"
-        Item.DataValue = InterfaceTransactionDetail.InterfaceCodes.GiftCard
+        Item.DataValue = InterfaceTransactionDetail.InterfaceCodes.GiftCardTransaction
         cmbType.Items.Add(Item)
     End Sub
     Private Sub CmdClose_Click(sender As Object, e As EventArgs) Handles CmdClose.Click
@@ -74,7 +74,7 @@ Public Class frmCreateInterfaceTransactionDetail
 
         ' Only web deposits also get a financial interface entry, written after the detail is
         ' saved.
-        If cmbType.Value = InterfaceTransactionDetail.InterfaceCodes.WebDeposit Then
+        If cmbType.Value = InterfaceTransactionDetail.InterfaceCodes.LockdownWebDeposits Then
             'Update Financial Interface 
             Dim FinInt As New FinancialInterface
             FinInt.TransactionID = _TransactionID

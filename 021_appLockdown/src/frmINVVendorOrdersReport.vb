@@ -210,7 +210,7 @@ Public Class frmINVVendorOrdersReport
 
         'vendors combo
         Dim flist As New FinancialEntityList
-        flist.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.VendorAccount)
+        flist.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Vendor)
         flist.ActivateFilter("", "Name ASC", DataViewRowState.CurrentRows)
         For Each tFinanEnt As FinancialEntity In flist
             templateItem = New ValueListItem

@@ -33,7 +33,7 @@ Public Class frmJobAssignmentEdit
             _Assignment = value
 
             'Initialize jobs list and select
-            _Jobs.DBFind(True, ResidentWorkerJobList.DBFindEnum.ByFacilityID, Globals.GlobalSettings.CurrentFacility.FacilityID, 0)
+            _Jobs.DBFind(True, ResidentWorkerJobList.DBFindEnum.AllByFacility, Globals.GlobalSettings.CurrentFacility.FacilityID, 0)
 
             'Temporary code until all jobs are terminated by the deactivation script
             Dim blnFound As Boolean = False
@@ -44,7 +44,7 @@ Public Class frmJobAssignmentEdit
                 If worker.ResidentWorkerJobID = _Assignment.JobID Then blnFound = True
             Next
 
-            If Not blnFound Then _Jobs.DBFind(False, ResidentWorkerJobList.DBFindEnum.ByID, _Assignment.JobID, 0)
+            If Not blnFound Then _Jobs.DBFind(False, ResidentWorkerJobList.DBFindEnum.ByJobID, _Assignment.JobID, 0)
 
             LoadJobs()
 
@@ -160,7 +160,7 @@ Public Class frmJobAssignmentEdit
             ' checks at save see the change.
             _Assignment.JobID = CType(cmbJob.SelectedItem.DataValue, ResidentWorkerJob).ResidentWorkerJobID
             _PayGrades = New JobPayGradesList
-            _PayGrades.DBFind(True, JobPayGradesList.DBFindEnum.ByJobID, _Assignment.JobID)
+            _PayGrades.DBFind(True, JobPayGradesList.DBFindEnum.JobIDActive, _Assignment.JobID)
             ' Grades are sorted by GradeLevel before filling the combo, and i follows that order
             ' so SelectedIndex lines up with the saved grade. If no grade matches, none is
             ' selected and Save asks for one.
@@ -227,7 +227,7 @@ Public Class frmJobAssignmentEdit
         If cmbJob.SelectedIndex >= 0 Then
             'Check if job to be assigned is already active
             Dim ActiveAssignments As New JobAssignmentsList
-            ActiveAssignments.DBFind(True, JobAssignmentsList.DBFindEnum.ByEntityIDFacilityID, Resident.EntityID, Globals.GlobalSettings.CurrentFacility.FacilityID)
+            ActiveAssignments.DBFind(True, JobAssignmentsList.DBFindEnum.AllByEntityIDFacilityID, Resident.EntityID, Globals.GlobalSettings.CurrentFacility.FacilityID)
             ActiveAssignments.ActivateFilter("IsDeleted = 0")
 
             Dim CheckJobAssignment As JobAssignment

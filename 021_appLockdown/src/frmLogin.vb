@@ -66,7 +66,7 @@ Partial Public Class frmLogin
 
     Private Sub SelectLoginType()
         Select Case _LoginType
-            Case SiteOptions.LogonTypes.ActiveDirectory : SSO_Login()
+            Case SiteOptions.LogonTypes.SSO : SSO_Login()
             Case SiteOptions.LogonTypes.Standard : StandardLogin()
             Case SiteOptions.LogonTypes.LDAPAuth : LdapLogin()
         End Select
@@ -448,7 +448,7 @@ Partial Public Class frmLogin
         If GlobalSettings.SiteOptions.ActiveDirectoryDomain.Length > 0 Then
             ' With a domain set and LogonType Standard, neither branch runs. _LoginType keeps its
             ' Standard default and the designer's visibility stays.
-            If GlobalSettings.SiteOptions.LogonType = SiteOptions.LogonTypes.ActiveDirectory Then
+            If GlobalSettings.SiteOptions.LogonType = SiteOptions.LogonTypes.SSO Then
                 ' Hide Non-AD Logon Controls Here 
                 txtUsername.Visible = False
                 txtPassword.Visible = False
@@ -456,7 +456,7 @@ Partial Public Class frmLogin
                 lblPassword.Visible = False
                 lblInstructions.Visible = False
                 lblStandardLogin.Visible = True
-                _LoginType = SiteOptions.LogonTypes.ActiveDirectory
+                _LoginType = SiteOptions.LogonTypes.SSO
             ElseIf GlobalSettings.SiteOptions.LogonType = SiteOptions.LogonTypes.LDAPAuth Then
                 lblStandardLogin.Visible = True
                 txtUsername.Visible = True

@@ -177,7 +177,7 @@ Public Class frmSensitiveSearchFieldEdit
     Private Function GetMaxLengthForField() As Int32
 
         Select Case CType(Me.cmbSearchField.SelectedItem.DataValue, SensitiveSearchFieldEnum)
-            Case SensitiveSearchFieldEnum.SFResidentID
+            Case SensitiveSearchFieldEnum.Resident_ID
                 ' The resident ID length comes from user options, not a constant. It is still
                 ' capped by CalculateTrueMax.
                 Dim ResEXL As Int32 = Globals.GlobalSettings.UserOptions.ResidentIDDigits()

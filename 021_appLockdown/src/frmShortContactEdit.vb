@@ -250,7 +250,7 @@ Public Class frmShortContactEdit
                     ' contact's EntityID. The contact's own birthday is used only when no entity
                     ' is found.
                     Dim EntityList As FinancialEntityList = New FinancialEntityList
-                    EntityList.DBFind(True, FinancialEntityList.DBFindEnum.ByContactEntityID, _Contact.EntityID)
+                    EntityList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _Contact.EntityID)
                     If EntityList.Count > 0 Then
                         dtBirthDay.Value = EntityList(0).Birthday
                     Else

@@ -150,7 +150,7 @@ Public Class frmSmartCardOptions
         Dim i As Integer = 0
         Dim pi As FinancialEntity
         Dim PropertyInventoryList As New FinancialEntityList
-        PropertyInventoryList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.PropertyInventory, 0, False)
+        PropertyInventoryList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory, 0, False)
 
         Dim li As New Infragistics.Win.ValueListItem
         li.DisplayText = " "

@@ -118,7 +118,7 @@ Partial Public Class frmUserOptions
         If Globals.GlobalSettings.UserOptions.PayrollMethod = itm.DataValue Then Me.cmbPayrollMethod.SelectedIndex = 1
         itm = New Infragistics.Win.ValueListItem
         itm.DisplayText = "Fixed Month Assignments"
-        itm.DataValue = Transaction.PayrollType.FixedMonth
+        itm.DataValue = Transaction.PayrollType.ByJobAssignmentFixedMonth
         Me.cmbPayrollMethod.Items.Add(itm)
         If Globals.GlobalSettings.UserOptions.PayrollMethod = itm.DataValue Then Me.cmbPayrollMethod.SelectedIndex = 2
         Me._tempLoadObject = Globals.GlobalSettings.UserOptions.PayrollMethod(Me.cmbPayrollMethod.Name)

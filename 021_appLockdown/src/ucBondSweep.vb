@@ -10,7 +10,7 @@ Public Class ucBondSweep
     Private _CashDrawer As libLockdown.CashDrawer
 
     Public Sub Start()
-        Me.Funds.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.ActiveGroup, libLockdown.FinancialEntity.EntityGroupEnum.Fund)
+        Me.Funds.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.ActiveGroup, libLockdown.FinancialEntity.EntityGroupEnum.SiteFund)
 
         ' Under the OPUS and StateStreet interfaces checks are never printed from this screen, and
         ' the user cannot turn printing back on.
@@ -52,7 +52,7 @@ Public Class ucBondSweep
         Else
             _Bonds.DBFind(True, libLockdown.TransactionList.DBFindEnum.BondsActiveAll, 0)
         End If
-        _Details.DBFind(_Bonds, libLockdown.TransactionDetailList.DBFindListEnum.Bonds)
+        _Details.DBFind(_Bonds, libLockdown.TransactionDetailList.DBFindListEnum.ByTransactionID)
 
         For Each Fund In Funds
             If Fund.IsBondFund Then
@@ -295,7 +295,7 @@ Public Class ucBondSweep
 
                     ' This links the bond's detail row to its check. If no detail is found, TD is
                     ' Nothing, and the resulting exception rolls back every check for this fund.
-                    TD = Me._Details.Find(libLockdown.TransactionDetailList.FindEnum.ByBondTransactionID, Bond.TransactionID)
+                    TD = Me._Details.Find(libLockdown.TransactionDetailList.FindEnum.ByTransactionID, Bond.TransactionID)
                     TD.DisburseTransactionID = intTransID
                     TD.DBUpdate(Nothing)
 
@@ -381,7 +381,7 @@ Public Class ucBondSweep
                 End If
             End If
             For Each Bond In Me._Bonds
-                TD = Me._Details.Find(libLockdown.TransactionDetailList.FindEnum.ByBondTransactionID, Bond.TransactionID)
+                TD = Me._Details.Find(libLockdown.TransactionDetailList.FindEnum.ByTransactionID, Bond.TransactionID)
                 TD.DisburseTransactionID = intTransID
                 TD.DBUpdate(Nothing)
             Next Bond

@@ -33,7 +33,7 @@ Public Class ucBondingInterfaces
             chkReAddCancelledBonds.Visible = False
 
             Select Case bondingMethod
-                Case TFFileIOBase.BondingInterfaces.SpillmanWS62PlusService
+                Case TFFileIOBase.BondingInterfaces.SpillmanWS62Plus
                     txtSpillmanWS62PlusBondingPassword.Enabled = True
                     txtSpillmanWS62PlusBondingUserName.Enabled = True
                     cmbSpillmanWS62PlusBondingDefaultBondAgency.Enabled = True
@@ -43,10 +43,10 @@ Public Class ucBondingInterfaces
                     pnlSpillmanWS62plus.BringToFront()
                 ' Both share the folder panel. Only Sarpy adds the mapping control, and only
                 ' JailTracker shows the re-add option.
-                Case TFFileIOBase.BondingInterfaces.SarpyBonds, TFFileIOBase.BondingInterfaces.JailTracker
+                Case TFFileIOBase.BondingInterfaces.TeldafenNE, TFFileIOBase.BondingInterfaces.JailTracker
                     pnlFileBasedSettings.Show()
                     pnlFileBasedSettings.BringToFront()
-                    If (bondingMethod = TFFileIOBase.BondingInterfaces.SarpyBonds) Then
+                    If (bondingMethod = TFFileIOBase.BondingInterfaces.TeldafenNE) Then
                         ucBondMapping.Show()
                         ucBondMapping.BringToFront()
                     ElseIf (bondingMethod = TFFileIOBase.BondingInterfaces.JailTracker) Then
@@ -54,7 +54,7 @@ Public Class ucBondingInterfaces
                     End If
                 ' This entry shares the service panel but leaves only the endpoint editable. The
                 ' disabled fields are still saved.
-                Case TFFileIOBase.BondingInterfaces.SpillmanWS62PlusPlain
+                Case TFFileIOBase.BondingInterfaces.Zuercher
                     txtSpillmanWS62PlusBondingPassword.Enabled = False
                     txtSpillmanWS62PlusBondingUserName.Enabled = False
                     cmbSpillmanWS62PlusBondingDefaultBondAgency.Enabled = False
@@ -152,7 +152,7 @@ Public Class ucBondingInterfaces
 
         bondItem = New modGeneral.ClbItem
         bondItem.DisplayText = "SpillmanWS62Plus (Service Only)"
-        bondItem.DataValue = TFFileIOBase.BondingInterfaces.SpillmanWS62PlusService
+        bondItem.DataValue = TFFileIOBase.BondingInterfaces.SpillmanWS62Plus
         arrParties.Add(bondItem)
 
         bondItem = New modGeneral.ClbItem
@@ -162,12 +162,12 @@ Public Class ucBondingInterfaces
 
         bondItem = New modGeneral.ClbItem
         bondItem.DisplayText = "Sarpy"
-        bondItem.DataValue = TFFileIOBase.BondingInterfaces.SarpyBonds
+        bondItem.DataValue = TFFileIOBase.BondingInterfaces.TeldafenNE
         arrParties.Add(bondItem)
 
         bondItem = New modGeneral.ClbItem
         bondItem.DisplayText = "Zuercher"
-        bondItem.DataValue = TFFileIOBase.BondingInterfaces.SpillmanWS62PlusPlain
+        bondItem.DataValue = TFFileIOBase.BondingInterfaces.Zuercher
         arrParties.Add(bondItem)
 
         bondItem = New modGeneral.ClbItem
@@ -214,7 +214,7 @@ Public Class ucBondingInterfaces
         cmbSpillmanWS62PlusBondingDefaultBondAgency.Items.Add(0, " ")
         cmbFileBasedDefaultBondAgency.Items.Add(0, " ")
 
-        lstProviders.DBFind(True, FinancialEntityList.DBFindEnum.GetBondAgencyList, 0, True)
+        lstProviders.DBFind(True, FinancialEntityList.DBFindEnum.BondFunds, 0, True)
 
         With lstProviders
             .ActivateFilter("", "Name ASC", DataViewRowState.CurrentRows)

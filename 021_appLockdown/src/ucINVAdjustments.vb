@@ -10,7 +10,7 @@ Public Class ucINVAdjustments
     Public Sub Start()
         ' Users are loaded before the adjustments so InitializeRow can turn each row's UserID into
         ' a name.
-        _Users.DBFind(UserList.DBFindEnum.All_allUsersEVER, 0)
+        _Users.DBFind(UserList.DBFindEnum.AllUsers, 0)
         LoadAdjustments()
     End Sub
     Public Function LoadAdjustments()

@@ -435,11 +435,11 @@ Partial Public Class ucInmate
         If lblView.Text = ViewActivePropertyMenu Then
             res.DBFind(True, ResidentPropertyList.DBFindEnum.AllActive, _Inmate.EntityID, 0, 0)
         ElseIf lblView.Text = ViewRetiredPropertyMenu Then
-            res.DBFind(True, ResidentPropertyList.DBFindEnum.Retired, _Inmate.EntityID, 0, 0)
+            res.DBFind(True, ResidentPropertyList.DBFindEnum.ByEntityIDRetired, _Inmate.EntityID, 0, 0)
         ElseIf lblView.Text = ViewReleasedPropertyMenu Then
-            res.DBFind(True, ResidentPropertyList.DBFindEnum.Released, _Inmate.EntityID, 0, 0)
+            res.DBFind(True, ResidentPropertyList.DBFindEnum.ByEntityIDReleased, _Inmate.EntityID, 0, 0)
         ElseIf lblView.Text = ViewReturnedPropertyMenu Then
-            res.DBFind(True, ResidentPropertyList.DBFindEnum.Returned, _Inmate.EntityID, 0, 0)
+            res.DBFind(True, ResidentPropertyList.DBFindEnum.ByEntityIDReturned, _Inmate.EntityID, 0, 0)
         ElseIf lblView.Text = ViewReceivedPropertyMenu Then
             res.DBFind(True, ResidentPropertyList.DBFindEnum.Received, _Inmate.EntityID, 0, 0)
         Else

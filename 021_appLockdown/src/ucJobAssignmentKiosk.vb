@@ -55,7 +55,7 @@ Public Class ucJobAssignmentKiosk
         ' Pay grades are limited to the jobs just loaded, so the jobs must be loaded first. These
         ' caches are not reloaded afterwards; items missing from them are looked up in the
         ' database by the scan handler.
-        _JobPayGrades.DBFind(True, JobPayGradesList.DBFindEnum.FindByJobID, _Jobs.BuildJobIDListString)
+        _JobPayGrades.DBFind(True, JobPayGradesList.DBFindEnum.JobIDListActive, _Jobs.BuildJobIDListString)
         _Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident, Nothing, False)
         _timMaintenance = New Timer
         _timMaintenance.Interval = 600000    '= 10 minutes
@@ -308,7 +308,7 @@ Public Class ucJobAssignmentKiosk
                             'The job associated with the pay grade is not cached.  This could be because it was
                             'not active, so find non-active jobs too to check for it.
                             Dim Jobs As New ResidentWorkerJobList
-                            Jobs.DBFind(True, ResidentWorkerJobList.DBFindEnum.FindByResidentWorkerJobID, NewPaygrade.JobID, Nothing)
+                            Jobs.DBFind(True, ResidentWorkerJobList.DBFindEnum.ByJobID, NewPaygrade.JobID, Nothing)
                             If Jobs.Count > 0 AndAlso Jobs(0).IsActive Then
                                 'A job that is active is found.
                                 NewJob = Jobs(0)
@@ -339,7 +339,7 @@ Public Class ucJobAssignmentKiosk
                         Dim AList As New JobAssignmentsList
 
                         'Check to see if the Resident is cached in the resident list
-                        Dim Resident As FinancialEntity = _Residents.Find(FinancialEntityList.FindEnum.FindByResidentID, CInt(Scan))
+                        Dim Resident As FinancialEntity = _Residents.Find(FinancialEntityList.FindEnum.ByResidentIDString, CInt(Scan))
 
                         If IsNothing(Resident) Then
 
@@ -413,7 +413,7 @@ Public Class ucJobAssignmentKiosk
         Dim CheckOutList As New JobAssignmentsList
 
         'Bring in any Assignment records for the resident
-        CheckOutList.DBFind(True, JobAssignmentsList.DBFindEnum.FindByEntityID, Resident.EntityID, GlobalSettings.CurrentFacility.FacilityID)
+        CheckOutList.DBFind(True, JobAssignmentsList.DBFindEnum.AllByEntityIDFacilityID, Resident.EntityID, GlobalSettings.CurrentFacility.FacilityID)
 
         ' Checkout needs exactly one assignment for the resident at this facility, and it must
         ' have been created at this station.
@@ -424,7 +424,7 @@ Public Class ucJobAssignmentKiosk
             If Assignment.CreatedStationID <> GlobalSettings.Station.StationID Then
 
                 Dim Station As New StationList
-                Station.DBFind(StationList.DBFindEnum.FindByStationID, Assignment.CreatedStationID)
+                Station.DBFind(StationList.DBFindEnum.ByID, Assignment.CreatedStationID)
 
                 Throw New Exception("The resident's currently assigned job is invalid for checkout at this station.  They need to " & _
                                         "be checked out at " & Station(0).Name & ".")
@@ -446,7 +446,7 @@ Public Class ucJobAssignmentKiosk
     ''' </summary>
     Private Sub DeleteResidentAssignments(Resident As FinancialEntity)
         Dim AList As New JobAssignmentsList
-        AList.DBFind(True, JobAssignmentsList.DBFindEnum.FindByEntityID, Resident.EntityID, GlobalSettings.CurrentFacility.FacilityID)
+        AList.DBFind(True, JobAssignmentsList.DBFindEnum.AllByEntityIDFacilityID, Resident.EntityID, GlobalSettings.CurrentFacility.FacilityID)
 
         Dim Assignment As JobAssignment = Nothing
         For Each Assignment In AList
@@ -463,7 +463,7 @@ Public Class ucJobAssignmentKiosk
         Dim AList As New JobAssignmentsList
 
         'Load the jobassignmentList with the entity ID
-        AList.DBFind(True, JobAssignmentsList.DBFindEnum.FindByEntityID, Resident.EntityID, GlobalSettings.CurrentFacility.FacilityID)
+        AList.DBFind(True, JobAssignmentsList.DBFindEnum.AllByEntityIDFacilityID, Resident.EntityID, GlobalSettings.CurrentFacility.FacilityID)
 
         If AList.Count = 0 Then
             'Resident is not assigned to a resident job - get the JobAssignment and add it to the grid

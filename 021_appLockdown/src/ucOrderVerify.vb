@@ -95,7 +95,7 @@ Public Class ucOrderVerify
 
             lblPopup.Visible = False
 
-            _CustomerEntities.DBFind(True, CustomerEntityList.DBFindEnum.CustomerEntityID, CustomerEntityID)
+            _CustomerEntities.DBFind(True, CustomerEntityList.DBFindEnum.ByID, CustomerEntityID)
 
             If _CustomerEntities.Count > 0 Then
                 _CustomerEntity = _CustomerEntities(0)
@@ -327,7 +327,7 @@ Public Class ucOrderVerify
     Private Sub LoadProducts()
         _Products.DBFind(True, ProductList.DBFindEnum.AccountProducts, 0)
         _ProductUPCs.DBFind(ProductUPCList.DBFindEnum.AccountUPCs, 0)
-        _InventoryProducts.DBFind(True, InventoryProductList.DBFindEnum.EntityID, _Inventory.EntityID)
+        _InventoryProducts.DBFind(True, InventoryProductList.DBFindEnum.ByInventoryID, _Inventory.EntityID)
 
     End Sub
 
@@ -356,7 +356,7 @@ Public Class ucOrderVerify
             If pr IsNot Nothing Then
                 invprod = _InventoryProducts.Find(InventoryProductList.FindEnum.ByProductID, pr.ProductID)
                 If invprod Is Nothing Then
-                    _InventoryProducts.DBFind(True, InventoryProductList.DBFindEnum.EntityID, _Inventory.EntityID)
+                    _InventoryProducts.DBFind(True, InventoryProductList.DBFindEnum.ByInventoryID, _Inventory.EntityID)
                     invprod = _InventoryProducts.Find(InventoryProductList.FindEnum.ByProductID, pr.ProductID)
 
                     If invprod Is Nothing Then
@@ -892,7 +892,7 @@ Public Class ucOrderVerify
             Else
                 ' The only check here is a match on the employee code. Any user it returns starts
                 ' the order over.
-                Supervisors.DBFind(True, UserList.DBFindEnum.EmployeeCode, txtUserIDCode.Text)
+                Supervisors.DBFind(True, UserList.DBFindEnum.ByBarcode, txtUserIDCode.Text)
 
                 If Supervisors IsNot Nothing AndAlso Supervisors.Count > 0 Then
                     Supervisor = Supervisors(0)

@@ -214,10 +214,10 @@ Public Class ucOrderCredit
             ip = ipList.Find(libLockdown.InventoryProductList.FindEnum.ByProductID, r.Cells("ProductID").Value)
             If ip IsNot Nothing Then
 
-                If ip.IsOnsiteItem AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CREDIT_ONSITE_ORDER) Then
+                If ip.IsOnsiteItem AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.OnsiteCreditEntry) Then
                     'Credit this item to the max amount
                     r.Cells("QtyPendingCredit").Value = r.Cells("QtyShipped").Value - r.Cells("QtyCredited").Value
-                ElseIf Not ip.IsOnsiteItem AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CREDIT_ONLINE_ORDER) Then
+                ElseIf Not ip.IsOnsiteItem AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.OffsiteCreditEntry) Then
                     'Credit this item to the max amount
                     r.Cells("QtyPendingCredit").Value = r.Cells("QtyShipped").Value - r.Cells("QtyCredited").Value
                 End If
@@ -387,9 +387,9 @@ Public Class ucOrderCredit
                 ' and Credit Entire Order check the product's IsOnsiteItem. Edit mode is
                 ' re-entered only if the user holds the matching flag.
                 inv = Me._Invoices.Find(CLng(Me.gridTransactions.ActiveRow.Cells("InvoiceID").Value))
-                If inv.IsOnsite AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CREDIT_ONSITE_ORDER) Then
+                If inv.IsOnsite AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.OnsiteCreditEntry) Then
                     Me.gridTransactions.PerformAction(UltraGridAction.EnterEditMode, False, False)
-                ElseIf Not inv.IsOnsite AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CREDIT_ONLINE_ORDER) Then
+                ElseIf Not inv.IsOnsite AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.OffsiteCreditEntry) Then
                     Me.gridTransactions.PerformAction(UltraGridAction.EnterEditMode, False, False)
                 End If
             Case Keys.Down
@@ -397,9 +397,9 @@ Public Class ucOrderCredit
                 Me.gridTransactions.PerformAction(UltraGridAction.BelowCell, False, False)
                 e.Handled = True
                 inv = Me._Invoices.Find(CLng(Me.gridTransactions.ActiveRow.Cells("InvoiceID").Value))
-                If inv.IsOnsite AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CREDIT_ONSITE_ORDER) Then
+                If inv.IsOnsite AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.OnsiteCreditEntry) Then
                     Me.gridTransactions.PerformAction(UltraGridAction.EnterEditMode, False, False)
-                ElseIf Not inv.IsOnsite AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CREDIT_ONLINE_ORDER) Then
+                ElseIf Not inv.IsOnsite AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.OffsiteCreditEntry) Then
                     Me.gridTransactions.PerformAction(UltraGridAction.EnterEditMode, False, False)
                 End If
             Case Keys.Right
@@ -407,9 +407,9 @@ Public Class ucOrderCredit
                 Me.gridTransactions.PerformAction(UltraGridAction.NextCellByTab, False, False)
                 e.Handled = True
                 inv = Me._Invoices.Find(CLng(Me.gridTransactions.ActiveRow.Cells("InvoiceID").Value))
-                If inv.IsOnsite AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CREDIT_ONSITE_ORDER) Then
+                If inv.IsOnsite AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.OnsiteCreditEntry) Then
                     Me.gridTransactions.PerformAction(UltraGridAction.EnterEditMode, False, False)
-                ElseIf Not inv.IsOnsite AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CREDIT_ONLINE_ORDER) Then
+                ElseIf Not inv.IsOnsite AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.OffsiteCreditEntry) Then
                     Me.gridTransactions.PerformAction(UltraGridAction.EnterEditMode, False, False)
                 End If
             Case Keys.Left
@@ -417,9 +417,9 @@ Public Class ucOrderCredit
                 Me.gridTransactions.PerformAction(UltraGridAction.PrevCellByTab, False, False)
                 e.Handled = True
                 inv = Me._Invoices.Find(CLng(Me.gridTransactions.ActiveRow.Cells("InvoiceID").Value))
-                If inv.IsOnsite AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CREDIT_ONSITE_ORDER) Then
+                If inv.IsOnsite AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.OnsiteCreditEntry) Then
                     Me.gridTransactions.PerformAction(UltraGridAction.EnterEditMode, False, False)
-                ElseIf Not inv.IsOnsite AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CREDIT_ONLINE_ORDER) Then
+                ElseIf Not inv.IsOnsite AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.OffsiteCreditEntry) Then
                     Me.gridTransactions.PerformAction(UltraGridAction.EnterEditMode, False, False)
                 End If
         End Select
@@ -459,9 +459,9 @@ Public Class ucOrderCredit
                 ' Onsite products need CREDIT_ONSITE_ORDER and other products need
                 ' CREDIT_ONLINE_ORDER. Without the matching flag the edit is cancelled and the
                 ' user hears a beep.
-                If prod.IsOnsiteItem AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CREDIT_ONSITE_ORDER) Then
+                If prod.IsOnsiteItem AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.OnsiteCreditEntry) Then
                     IsToCredit = True
-                ElseIf Not prod.IsOnsiteItem AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CREDIT_ONLINE_ORDER) Then
+                ElseIf Not prod.IsOnsiteItem AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.OffsiteCreditEntry) Then
                     IsToCredit = True
                 Else
                     lqty = 0

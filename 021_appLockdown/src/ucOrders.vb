@@ -99,7 +99,7 @@ Public Class ucOrders
         If GlobalSettings.UserOptions.FilterOrderPostByOnsiteCustomer Then
             _CustomerSite = GlobalSettings.OnsiteCustomer
         Else
-            sCustomer.DBFind(True, FinancialEntityList.DBFindEnum.dbfLinkEntityID, _SaleEntity.CustomerID)
+            sCustomer.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _SaleEntity.CustomerID)
             Try
                 ' An empty result list throws here, and the catch treats that as no customer site.
                 _CustomerSite = sCustomer(0)
@@ -110,7 +110,7 @@ Public Class ucOrders
         End If
 
         Dim sInventory As New FinancialEntityList
-        sInventory.DBFind(True, FinancialEntityList.DBFindEnum.dbfLinkEntityID, _SaleEntity.InventoryID)
+        sInventory.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _SaleEntity.InventoryID)
         Try
             _Inventory = sInventory(0)
         Catch ex As Exception

@@ -18,7 +18,7 @@ Public Class ucPayrollHistory
 
 
         ' If no detail matches a row, its Period Start and Period End cells stay blank.
-        _Detail = _TransactionDetails.Find(libLockdown.TransactionDetailList.FindEnum.TransactionIDReceiptID, e.Row.Cells("TransactionID").Value)
+        _Detail = _TransactionDetails.Find(libLockdown.TransactionDetailList.FindEnum.ByTransactionID, e.Row.Cells("TransactionID").Value)
         If _Detail IsNot Nothing Then
             e.Row.Cells("PeriodStart").Value = _Detail.PayPeriodStartDate.ToShortDateString
             e.Row.Cells("PeriodEnd").Value = _Detail.PayPeriodEndDate.ToShortDateString

@@ -169,7 +169,7 @@ Public Class ucPropertyReports
         Dim Entity As FinancialEntity
         Dim Item As Infragistics.Win.ValueListItem
 
-        EntityList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.InventoryLocation, True)
+        EntityList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory, True)
         For Each Entity In EntityList
             ' Only active locations are listed.
             If Entity.IsActive Then

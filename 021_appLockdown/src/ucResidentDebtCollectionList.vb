@@ -31,7 +31,7 @@ Public Class ucResidentDebtCollectionList
             ' exists) or (no shared folders and the shared template exists).
             If Globals.GlobalSettings.StationConfig.AllowSharedFolders AndAlso IO.File.Exists(Globals.GlobalSettings.UserOptions.TRIPDebtLetter) OrElse
                 Not Globals.GlobalSettings.StationConfig.AllowSharedFolders AndAlso _
-                    libLockdown.SharedDocument.Exists(libLockdown.SharedDocument.DebtLetterFileNames.TRIPDebtLetter, libLockdown.SharedDocument.FileTypes.Template, Globals.GlobalSettings.UserOptions.TRIPDebtLetterPriority()) Then
+                    libLockdown.SharedDocument.Exists(libLockdown.SharedDocument.DebtLetterFileNames.TRIPDebtLetter, libLockdown.SharedDocument.FileTypes.DebtLetter, Globals.GlobalSettings.UserOptions.TRIPDebtLetterPriority()) Then
                 ' This only ever shows the item. It stays hidden, as set in the designer, when no
                 ' TRIP debt letter template is found.
                 UltraExplorerBar1.Groups("Common Tasks").Items("Reprint Letters").Visible = True
@@ -132,7 +132,7 @@ Public Class ucResidentDebtCollectionList
                 If gridTransactions.Selected.Rows.Count > 0 AndAlso _
                         (Globals.GlobalSettings.StationConfig.AllowSharedFolders AndAlso IO.File.Exists(Globals.GlobalSettings.UserOptions.DebtLetterHeader) OrElse
                          Not Globals.GlobalSettings.StationConfig.AllowSharedFolders AndAlso _
-                            libLockdown.SharedDocument.Exists(libLockdown.SharedDocument.DebtLetterFileNames.DebtLetterHeader, libLockdown.SharedDocument.FileTypes.Template, Globals.GlobalSettings.UserOptions.DebtLetterHeaderPriority())) Then
+                            libLockdown.SharedDocument.Exists(libLockdown.SharedDocument.DebtLetterFileNames.DebtLetterHeader, libLockdown.SharedDocument.FileTypes.DebtLetter, Globals.GlobalSettings.UserOptions.DebtLetterHeaderPriority())) Then
                     Dim efl As New FinancialEntityList
                     Dim tlTemp As New TransactionList
                     Dim totalWrite As Long

@@ -346,7 +346,7 @@ Partial Public Class ucResidentOrders
                             ' The invoice is found through the posting ID of the transaction's
                             ' first detail line. Entities and details are then read for that
                             ' invoice.
-                            invoiceDetails.DBFind(True, InvoiceDetailList.DBFindEnum.dbfByCommissaryPostingID, transDetails.Item(0).PostingID)
+                            invoiceDetails.DBFind(True, InvoiceDetailList.DBFindEnum.ByPostingID, transDetails.Item(0).PostingID)
                             invoices.DBFind(InvoiceList.DBFindEnum.ByInvoiceID, invoiceDetails.Item(0).InvoiceID)
                             entities.DBFind(True, FinancialEntityList.DBFindEnum.dbfInvoiceReceiptsByInvoiceIDOnly, invoiceDetails.Item(0).InvoiceID)
                             If invoices.Count > 0 Then

@@ -501,7 +501,7 @@ Public Class ucResidentProperty
 
         ' Only active inventory locations are offered. InventoryEntityID needs a selected item, so
         ' at least one active location is expected.
-        List.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.InventoryLocation, True)
+        List.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory, True)
         For Each Entity In List
             If Entity.IsActive Then
                 Item = New Infragistics.Win.ValueListItem

@@ -49,7 +49,7 @@ Partial Public Class ucVisitor
         If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CanDoSystemSetup) Then
             _UserList.DBFind(UserList.DBFindEnum.AllActiveUsers, 0)
         Else
-            _UserList.DBFind(UserList.DBFindEnum.dbfUserListForFacility, GlobalSettings.CurrentUser.DefaultFacilityID)
+            _UserList.DBFind(UserList.DBFindEnum.ActiveByDefaultFacilityID, GlobalSettings.CurrentUser.DefaultFacilityID)
         End If
         cmbUsers.Items.Clear()
         For Each usr As User In _UserList

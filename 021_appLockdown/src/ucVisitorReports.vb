@@ -17,7 +17,7 @@ Public Class ucVisitorReports
         If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CanDoSystemSetup) Then
             Users.DBFind(UserList.DBFindEnum.AllActiveUsers, 0)
         Else
-            Users.DBFind(UserList.DBFindEnum.dbfUserListForFacility, GlobalSettings.CurrentUser.DefaultFacilityID)
+            Users.DBFind(UserList.DBFindEnum.ActiveByDefaultFacilityID, GlobalSettings.CurrentUser.DefaultFacilityID)
         End If
         cmbUsers.Items.Clear()
         For Each usr As User In Users

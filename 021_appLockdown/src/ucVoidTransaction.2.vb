@@ -228,7 +228,7 @@ Partial Public Class ucVoidTransaction
 
         If Transaction.Type = Transaction.TransactionType.CashDisbursement And Transaction.BillType = Transaction.BillTypeEnum.Debit Then
             Dim dlr As New DebitReleaseList
-            dlr.DBFind(True, DebitReleaseList.DBFindEnum.RelTransactionID, Transaction.TransactionID)
+            dlr.DBFind(True, DebitReleaseList.DBFindEnum.ByTransactionID, Transaction.TransactionID)
             If dlr.Count > 0 Then
                 Dim release As DebitRelease
                 Dim fel As New FinancialEntityList
