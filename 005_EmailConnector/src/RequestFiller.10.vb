@@ -336,7 +336,7 @@ Partial Public Class RequestFiller
             If Globals.GlobalSettings.UserOptions.ATMDisplayAdmitKitDebt Then
                 If Globals.GlobalSettings.UserOptions.AdmitKitEnabled And Globals.GlobalSettings.UserOptions.AdmitKitSaleEntityID > 0 Then
                     Dim txnList As New TransactionList()
-                    txnList.DBFind(True, TransactionList.DBFindEnum.TxnsByFEID, sTokens(4))
+                    txnList.DBFind(True, TransactionList.DBFindEnum.ByEntityID_ALL, sTokens(4))
                     txnList.ActivateFilter("SecEntityID=" & Globals.GlobalSettings.UserOptions.AdmitKitSaleEntityID, "", DataViewRowState.CurrentRows)
                     For Each txn As Transaction In txnList
                         lngTotal += txn.UnclearedAmount
@@ -345,7 +345,7 @@ Partial Public Class RequestFiller
 
                 If Globals.GlobalSettings.UserOptions.SecondAdmitKitEnabled And Globals.GlobalSettings.UserOptions.SecondAdmitKitSaleEntityID > 0 Then
                     Dim txnList2 As New TransactionList()
-                    txnList2.DBFind(True, TransactionList.DBFindEnum.TxnsByFEID, sTokens(4))
+                    txnList2.DBFind(True, TransactionList.DBFindEnum.ByEntityID_ALL, sTokens(4))
                     txnList2.ActivateFilter("SecEntityID=" & Globals.GlobalSettings.UserOptions.SecondAdmitKitSaleEntityID, "", DataViewRowState.CurrentRows)
                     For Each txn As Transaction In txnList2
                         lngTotal += txn.UnclearedAmount

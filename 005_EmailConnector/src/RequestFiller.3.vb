@@ -250,7 +250,7 @@ Partial Public Class RequestFiller
                     Dim l_Res As ISmartCard.SmartCardLoginResults
                     l_Res = modSmartCards.SmartCardValidForLogin(l_ResidentList.Item(0), sTokens(5))
                     Select Case l_Res
-                        Case ISmartCard.SmartCardLoginResults.CardAssigned
+                        Case ISmartCard.SmartCardLoginResults.Valid
                             l_LoginResults = VerifyResidentTypes.ExistsWithCard
                             Dim l_SmartCardErrors As String = ""
                             Dim l_amt As Integer = CInt(sTokens(6))
@@ -260,7 +260,7 @@ Partial Public Class RequestFiller
 
                         Case ISmartCard.SmartCardLoginResults.CardMisMatch
                             l_LoginResults = VerifyResidentTypes.CardMisMatch
-                        Case ISmartCard.SmartCardLoginResults.CardNotAssigned
+                        Case ISmartCard.SmartCardLoginResults.CardNotFound
                             l_LoginResults = VerifyResidentTypes.CardNotAssigned
                     End Select
                 End If
@@ -344,7 +344,7 @@ Partial Public Class RequestFiller
                     Dim l_Res As ISmartCard.SmartCardLoginResults
                     l_Res = modSmartCards.SmartCardValidForLogin(l_ResidentList.Item(0), sTokens(6))
                     Select Case l_Res
-                        Case ISmartCard.SmartCardLoginResults.CardAssigned
+                        Case ISmartCard.SmartCardLoginResults.Valid
                             l_LoginResults = VerifyResidentTypes.ExistsWithCard
                             Dim l_SmartCardErrors As String = ""
                             Dim l_amt As Integer = CInt(sTokens(7))
@@ -354,7 +354,7 @@ Partial Public Class RequestFiller
 
                         Case ISmartCard.SmartCardLoginResults.CardMisMatch
                             l_LoginResults = VerifyResidentTypes.CardMisMatch
-                        Case ISmartCard.SmartCardLoginResults.CardNotAssigned
+                        Case ISmartCard.SmartCardLoginResults.CardNotFound
                             l_LoginResults = VerifyResidentTypes.CardNotAssigned
                     End Select
                 End If

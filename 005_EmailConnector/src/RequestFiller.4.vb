@@ -172,7 +172,7 @@ Partial Public Class RequestFiller
         Else
             'filter
             Dim oProductlist As New libLockdown.ProductList
-            oProductlist.DBFind(True, ProductList.DBFindEnum.FindByOrderCodeList, plist.BuildIDList(PreorderList.BuildListEnum.BuildListByID))
+            oProductlist.DBFind(True, ProductList.DBFindEnum.NotOnsiteProducts)
 
             plist.CopyInto(tpreorder.BaseDataset, "ProductID IN " & oProductlist.MakeListString())
         End If
@@ -270,9 +270,9 @@ Partial Public Class RequestFiller
         Dim p As Product
         Dim pl As New ProductList
         If GlobalSettings.UserOptions.SendOnsiteProductsToKiosk("") Then
-            pl.DBFind(True, ProductList.DBFindEnum.FindBySentToCommissary, 0)
+            pl.DBFind(True, ProductList.DBFindEnum.AllActiveProducts, 0)
         Else
-            pl.DBFind(True, ProductList.DBFindEnum.ActiveAndPhoneProductsOnly, 0)
+            pl.DBFind(True, ProductList.DBFindEnum.NotOnsiteProducts, 0)
         End If
         Dim pc As ProductPrice
         For Each p In pl
@@ -392,7 +392,7 @@ Partial Public Class RequestFiller
                         If trant2.BillType <> Transaction.BillTypeEnum.BondPayback Then 'no bond paybacks should be avaiable here
                             Dim pay As New TransactionList
                             Dim comment As String
-                            pay.DBFind(True, TransactionList.DBFindEnum.FindByOrigTransID, trant2.OrigTransactionID)
+                            pay.DBFind(True, TransactionList.DBFindEnum.TransactionsByOrigTransactionID, trant2.OrigTransactionID)
                             If pay.Count > 0 Then
                                 comment = pay(0).DisplayComment(ent2.EntityID)
                             End If

@@ -618,7 +618,7 @@ Partial Public Class RequestFiller
             ' When the option is off, only preorders whose ProductID appears in the list found by
             ' DBFind are copied.
             Dim orderedProducts As New ProductList
-            orderedProducts.DBFind(True, ProductList.DBFindEnum.FindByIDList, buyingPersonOrders.BuildIDList(PreorderList.BuildListEnum.ProductID))
+            orderedProducts.DBFind(True, ProductList.DBFindEnum.ProductIDList, buyingPersonOrders.BuildIDList(PreorderList.BuildListEnum.ProductID))
             buyingPersonOrders.CopyInto(preorderList.BaseDataset, "ProductID IN " & orderedProducts.MakeListString(), DataViewRowState.CurrentRows)
         End If
 

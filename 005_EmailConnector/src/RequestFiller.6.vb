@@ -65,8 +65,8 @@ Partial Public Class RequestFiller
                 Dim commissaryProducts As New ProductList
 
                 commissaryProducts.DBFind(True, _
-                    ProductList.DBFindEnum.LoadFromProductIDList, _
-                    preorders.BuildIDList())
+                    ProductList.DBFindEnum.ProductIDList, _
+                    preorders.BuildIDList(PreorderList.BuildListEnum.ProductID))
 
                 preorders.CopyInto( _
                     allPreordersForResident.BaseDataset, _
@@ -267,7 +267,7 @@ Partial Public Class RequestFiller
     Private Function FindProduct(ByVal OrderCode As String) As Product
 
         Dim avail As New ProductList
-        avail.DBFind(True, ProductList.DBFindEnum.LoadByProductOrderCode, OrderCode)
+        avail.DBFind(True, ProductList.DBFindEnum.ByOrderCode, OrderCode)
         If avail.Count > 0 Then
             Return avail(0)
         Else
@@ -305,7 +305,7 @@ Partial Public Class RequestFiller
 
                 Dim existingTransactions As New TransactionList
 
-                existingTransactions.DBFind(True, TransactionList.DBFindEnum.LoadByLoadCardGuid, CStr(sTokens(7)))
+                existingTransactions.DBFind(True, TransactionList.DBFindEnum.TransactionByGUIDReference, CStr(sTokens(7)))
 
                 If existingTransactions.Count > 0 Then
                     Dim pendingTransaction As Transaction
@@ -386,7 +386,7 @@ Partial Public Class RequestFiller
                 Throw New Exception("Unable to find SmartCardFund.")
             End If
             transf.DBFind(True, _
-                TransactionList.DBFindEnum.LoadByLoadCardGuid, _
+                TransactionList.DBFindEnum.TransactionByGUIDReference, _
                 transactionGuid.ToString("N"))
             If transf.Count = 0 Then
                 'Cannot find the transaction.
@@ -486,7 +486,7 @@ Partial Public Class RequestFiller
         Dim alreadyBilled As Boolean = False
         If Not guidRef Is Nothing AndAlso guidRef.Length > 0 Then
             Dim bills As New TransactionList
-            bills.DBFind(True, TransactionList.DBFindEnum.LoadByLoadCardGuid, guidRef)
+            bills.DBFind(True, TransactionList.DBFindEnum.TransactionByGUIDReference, guidRef)
             If bills.Count > 0 Then
                 transID = bills(0).TransactionID
                 alreadyBilled = True

@@ -166,7 +166,7 @@ Partial Public Class RequestFiller
         Dim AccountsList As New AccountList
         Dim ResidentsList As New FinancialEntityList
         Dim sb As New StringBuilder
-        ResidentsList.DBFind(True, FinancialEntityList.DBFindEnum.FindMultipleEntities, FinancialEntity.EntityGroupEnum.ACTIVE_RESIDENT)
+        ResidentsList.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident)
         AccountsList.DBFind(True, AccountList.DBFindEnum.FindMultipleOwners, ResidentsList.BuildEntityIDListString, CType(AccountList.AccountType.RESIDENT_SFP, AccountList.AccountType), False, Nothing)
         Dim AccountResident As FinancialEntity
         Dim discretionaryAmount As Integer = 0

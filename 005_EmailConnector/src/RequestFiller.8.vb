@@ -111,7 +111,7 @@ Partial Public Class RequestFiller
             details.InvoiceID = sTokens(5)
             details.DBFind(True, InvoiceDetailList.DBFindEnum.ByInvoiceID, entity.EntityID)
             transactions.DBFind(True, TransactionList.DBFindEnum.Find_InvoiceIDListByEntityID, details.BuildIDList(InvoiceDetailList.BuildListTypeEnum.InvoiceID))
-            products.DBFind(True, ProductList.DBFindEnum.Find_ProductIDList, details.BuildIDList(InvoiceDetailList.BuildListTypeEnum.ProductID))
+            products.DBFind(True, ProductList.DBFindEnum.ProductIDList, details.BuildIDList(InvoiceDetailList.BuildListTypeEnum.ProductID))
 
             For Each currentDetail In details
                 If currentTransaction Is Nothing OrElse currentTransaction.InvoiceID <> currentDetail.InvoiceID Then
@@ -188,7 +188,7 @@ Partial Public Class RequestFiller
             Dim invoicedetails As New ResidentInvoiceDetailList
             invoicedetails.DBFind(True, ResidentInvoiceDetailList.DBFind1Enum.Find_DateAddedBetweenGTLT, entities(0).EntityID, GlobalSettings.UserOptions.KioskOrderVerificationCutoffDate, DateNow)
             Dim invoices As New InvoiceList
-            invoices.DBFind(InvoiceList.DBFindEnum.Find_AllByDetailIDList, invoicedetails.BuildList(ResidentInvoiceDetailList.BuildListEnum.Select_InvoiceIDList), False)
+            invoices.DBFind(InvoiceList.DBFindEnum.ByInvoiceIDList, invoicedetails.BuildList(ResidentInvoiceDetailList.BuildListEnum.InvoiceID), False)
             invoices.ActivateFilter("", "DateFinalized DESC", DataViewRowState.CurrentRows)
             Dim transactions As New TransactionList
             transactions.DBFind(True, TransactionList.DBFindEnum.Find_InvoiceIDListByEntityID, invoices.BuildInvoiceIDList())

@@ -24,7 +24,7 @@ Partial Public Class RequestFiller
         If sTokens.Length = 5 Then
             'Get all restriction id's with this entity manually assigned
             lRestrictionList.dbfind(RestrictionList.DBFindEnum.All, 0)
-            lAssignmentList.DBFind(RestrictionAssignmentList.DBFindEnum.dbfRestrictionsForEntity, lEntity.EntityID)
+            lAssignmentList.DBFind(RestrictionAssignmentList.DBFindEnum.ByEntityIDActive, lEntity.EntityID)
             For Each lAssignment In lAssignmentList
                 lRestriction = lRestrictionList.Find(lAssignment.RestrictionID)
                 If Not lRestriction Is Nothing AndAlso lRestriction.IsActiveToday Then
@@ -34,7 +34,7 @@ Partial Public Class RequestFiller
             Next
 
             'Now do the same thing for automatic restriction assignments
-            lRestrictionRuleList.DBFind(RestrictionRuleList.DBFindEnum.dbfFindByKeyID, lRestrictionList.BuildRestrictionIDList)
+            lRestrictionRuleList.DBFind(RestrictionRuleList.DBFindEnum.ByRestrictionIDList, lRestrictionList.BuildRestrictionIDList)
             For Each lRestrictionRule In lRestrictionRuleList
                 If lRestrictionRule.IsMatch(lEntity) Then
                     lRestriction = lRestrictionList.Find(lRestrictionRule.RestrictionID)
@@ -58,7 +58,7 @@ Partial Public Class RequestFiller
             Dim lRestrictionsWithPriority As New List(Of Restriction)
             'Get all restriction id's with this entity manually assigned
             lRestrictionList.dbfind(RestrictionList.DBFindEnum.All, 0)
-            lAssignmentList.DBFind(RestrictionAssignmentList.DBFindEnum.dbfRestrictionsForEntity, lEntity.EntityID)
+            lAssignmentList.DBFind(RestrictionAssignmentList.DBFindEnum.ByEntityIDActive, lEntity.EntityID)
             For Each lAssignment In lAssignmentList
                 lRestriction = lRestrictionList.Find(lAssignment.RestrictionID)
                 If Not lRestriction Is Nothing AndAlso lRestriction.IsActiveToday Then
@@ -67,7 +67,7 @@ Partial Public Class RequestFiller
             Next
 
             'Now do the same thing for automatic restriction assignments
-            lRestrictionRuleList.DBFind(RestrictionRuleList.DBFindEnum.dbfFindByKeyID, lRestrictionList.BuildRestrictionIDList)
+            lRestrictionRuleList.DBFind(RestrictionRuleList.DBFindEnum.ByRestrictionIDList, lRestrictionList.BuildRestrictionIDList)
             For Each lRestrictionRule In lRestrictionRuleList
                 If lRestrictionRule.IsMatch(lEntity) Then
                     lRestriction = lRestrictionList.Find(lRestrictionRule.RestrictionID)
@@ -269,7 +269,7 @@ Partial Public Class RequestFiller
 
             If Not lRestrictionFund Is Nothing Then
                 Dim resFundList As New RestrictionList
-                resFundList.dbfind(RestrictionList.DBFindEnum.dbRestrictionID, lRestrictionFund.RestrictionID)
+                resFundList.dbfind(RestrictionList.DBFindEnum.ByID, lRestrictionFund.RestrictionID)
                 ' Only a restriction active today blocks billing, and only when its fund entry is
                 ' marked NoBilling.
                 If resFundList(0).IsActiveToday Then

@@ -36,7 +36,7 @@ Partial Public Class LockdownService
             restRuleList.DBFind(True, libLockdown.RestrictionRuleList.DBFindEnum.ByRestrictionID, restriction.RestrictionID)
         End If
         If restriction.IsManualAssign Then
-            restAssignList.DBFind(libLockdown.RestrictionAssignmentList.DBFindEnum.RestrictionID, restriction.RestrictionID)
+            restAssignList.DBFind(libLockdown.RestrictionAssignmentList.DBFindEnum.ByRestrictionIDActive, restriction.RestrictionID)
         End If
 
         'Add a special check for web debit service
@@ -122,12 +122,12 @@ Partial Public Class LockdownService
 
             Dim releaseList As New libLockdown.EntityReleaseList
             ' Only releases that started more than 10 minutes ago are cleared.
-            releaseList.DBFind(libLockdown.EntityReleaseList.DBFindEnum.ReleaseStartBeforeDate, Date.Now.AddMinutes(-10))
+            releaseList.DBFind(libLockdown.EntityReleaseList.DBFindEnum.OpenReleasesOlderThan, Date.Now.AddMinutes(-10))
 
             Dim releaseActionList As New libLockdown.EntityReleaseActionList
             ' Loads the actions for all releases in one query. They are then filtered per release
             ' in memory.
-            releaseActionList.DBFind(True, libLockdown.EntityReleaseActionList.DBFindEnum.EntityReleaseID, releaseList.BuildListString(libLockdown.EntityReleaseList.ListEnum.EntityReleaseID))
+            releaseActionList.DBFind(True, libLockdown.EntityReleaseActionList.DBFindEnum.ActiveByEntityReleaseIDList, releaseList.BuildListString(libLockdown.EntityReleaseList.ListEnum.EntityReleaseID))
 
             For Each entityRelease As libLockdown.EntityRelease In releaseList
 
@@ -209,7 +209,7 @@ Partial Public Class LockdownService
 
         Dim entityReleaseList As New libLockdown.EntityReleaseList
         entityReleaseList.DBFind(True,
-          libLockdown.EntityReleaseList.DBFindEnum.StationID, Globals.GlobalSettings.Station.StationID)
+          libLockdown.EntityReleaseList.DBFindEnum.OpenReleasesServiceByStationID, Globals.GlobalSettings.Station.StationID)
 
         For Each entityRelease As libLockdown.EntityRelease In entityReleaseList
             ' Duplicate release IDs are skipped. The key is the release ID and the value is the

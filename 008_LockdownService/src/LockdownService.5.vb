@@ -179,7 +179,7 @@ Partial Public Class LockdownService
             Dim objGroup As New FinancialInterfaceList
             ' objGroup starts with only the incomplete transactions created in the last two
             ' minutes, so these are retried on every run whatever the throttle says.
-            objGroup.DBFind(True, FinancialInterfaceList.DBFindEnum.FindByFacilityIDNotComplete, Globals.GlobalSettings.CurrentFacility.FacilityID, DateTimeNow.AddMinutes(-2), DateTimeNow)
+            objGroup.DBFind(True, FinancialInterfaceList.DBFindEnum.IncompleteByFacilityID, Globals.GlobalSettings.CurrentFacility.FacilityID, DateTimeNow.AddMinutes(-2), DateTimeNow)
 
             ' The fetch of a new batch is throttled per _User: it runs only when
             ' FinancialInterfacesMinuteMod minutes have passed since that user's last trigger. The
@@ -197,7 +197,7 @@ Partial Public Class LockdownService
                 End If
 
                 Dim objGroupBatch As New FinancialInterfaceList
-                objGroupBatch.DBFindTop(True, FinancialInterfaceList.DBFindEnum.FindByFacilityIDNotComplete, Globals.GlobalSettings.CurrentFacility.FacilityID, DateTimeNow, Globals.GlobalSettings.UserOptions.FinancialInterfacesBatchSize)
+                objGroupBatch.DBFindTop(True, FinancialInterfaceList.DBFindEnum.IncompleteByFacilityID, Globals.GlobalSettings.CurrentFacility.FacilityID, DateTimeNow, Globals.GlobalSettings.UserOptions.FinancialInterfacesBatchSize)
                 ' Items created in the last two minutes are kept and the batch is added to them.
                 ' Otherwise the batch replaces the empty list.
                 If objGroup.Count > 0 Then '#9827, if the previous batch was greater than zero then we are not ready to move onto the next batch

@@ -32,7 +32,7 @@ Partial Public Class LockdownService
         Try
             UserAuths = New UserAuthList
             ' Sessions whose heartbeat is more than 5 minutes old are treated as gone.
-            UserAuths.DBFind(True, UserAuthList.DBFindEnum.DBFind_AccessHeartbeatOlderThan, modMisc.DateNow().AddMinutes(-5))
+            UserAuths.DBFind(True, UserAuthList.DBFindEnum.NeedingCleanup, modMisc.DateNow().AddMinutes(-5))
 
             For Each ThisUserAuth In UserAuths
                 ' The session end is set to the last heartbeat rather than now, so the

@@ -24,7 +24,7 @@ Partial Public Class LockdownService
       End If
       If (GlobalSettings.OnsiteCustomerDetail IsNot Nothing) Then
         Dim PLL As New PriceListList
-        PLL.DBFind(PriceListList.DBFindEnum.ID, GlobalSettings.OnsiteCustomerDetail.PriceListID)
+        PLL.DBFind(PriceListList.DBFindEnum.ByID, GlobalSettings.OnsiteCustomerDetail.PriceListID)
         ' If no price list matches, nothing is imported and the file stays where it is.
         If (PLL.Count > 0) Then
           Dim PL = PLL.Item(0)

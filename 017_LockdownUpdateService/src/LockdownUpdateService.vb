@@ -35,6 +35,9 @@ Public Class LockdownUpdateService
 		UpdateDownloading = 7
 	End Enum
 	Dim _Users() As String
+	Public Sub New()
+		InitializeComponent()
+	End Sub
 	Protected Overrides Sub OnStop()
 	End Sub
 	Private Function DoUpdate() As libLockdown.Update

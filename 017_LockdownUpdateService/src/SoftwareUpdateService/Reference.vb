@@ -255,8 +255,8 @@ Namespace SoftwareUpdateService
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0")>  _
     Public Class SoftwareUpdateServiceClient
-        Inherits System.ServiceModel.ClientBase(Of LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService)
-        Implements LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService
+        Inherits System.ServiceModel.ClientBase(Of Global.LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService)
+        Implements Global.LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService
         
         ''' <summary>
         ''' This overload reads the endpoint from the application configuration. It throws if the
@@ -298,7 +298,7 @@ Namespace SoftwareUpdateService
         ''' The arguments are passed through unchanged, and the client does no validation, so empty
         ''' or null values reach the service as they are.
         ''' </summary>
-        Public Function CheckForUpdate(ByVal Token As String, ByVal Type As Integer, ByVal Identifier As String, ByVal Version As String, ByVal TokenCredentials As LockdownUpdateService.SoftwareUpdateService.AccessTokenAnswerComponents) As LockdownUpdateService.SoftwareUpdateService.wsUpdateResponse Implements LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService.CheckForUpdate
+        Public Function CheckForUpdate(ByVal Token As String, ByVal Type As Integer, ByVal Identifier As String, ByVal Version As String, ByVal TokenCredentials As Global.LockdownUpdateService.SoftwareUpdateService.AccessTokenAnswerComponents) As Global.LockdownUpdateService.SoftwareUpdateService.wsUpdateResponse Implements Global.LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService.CheckForUpdate
             Return MyBase.Channel.CheckForUpdate(Token, Type, Identifier, Version, TokenCredentials)
         End Function
         
@@ -306,31 +306,31 @@ Namespace SoftwareUpdateService
         ''' Faults and transport errors surface when the returned task is awaited, not when this
         ''' method returns.
         ''' </summary>
-        Public Function CheckForUpdateAsync(ByVal Token As String, ByVal Type As Integer, ByVal Identifier As String, ByVal Version As String, ByVal TokenCredentials As LockdownUpdateService.SoftwareUpdateService.AccessTokenAnswerComponents) As System.Threading.Tasks.Task(Of LockdownUpdateService.SoftwareUpdateService.wsUpdateResponse) Implements LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService.CheckForUpdateAsync
+        Public Function CheckForUpdateAsync(ByVal Token As String, ByVal Type As Integer, ByVal Identifier As String, ByVal Version As String, ByVal TokenCredentials As Global.LockdownUpdateService.SoftwareUpdateService.AccessTokenAnswerComponents) As System.Threading.Tasks.Task(Of Global.LockdownUpdateService.SoftwareUpdateService.wsUpdateResponse) Implements Global.LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService.CheckForUpdateAsync
             Return MyBase.Channel.CheckForUpdateAsync(Token, Type, Identifier, Version, TokenCredentials)
         End Function
         
-        Public Function GetCurrentOperation(ByVal Token As String, ByVal Type As Integer, ByVal Identifier As String, ByVal TokenCredentials As LockdownUpdateService.SoftwareUpdateService.AccessTokenAnswerComponents) As LockdownUpdateService.SoftwareUpdateService.wsUpdateGetOperationResponse Implements LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService.GetCurrentOperation
+        Public Function GetCurrentOperation(ByVal Token As String, ByVal Type As Integer, ByVal Identifier As String, ByVal TokenCredentials As Global.LockdownUpdateService.SoftwareUpdateService.AccessTokenAnswerComponents) As Global.LockdownUpdateService.SoftwareUpdateService.wsUpdateGetOperationResponse Implements Global.LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService.GetCurrentOperation
             Return MyBase.Channel.GetCurrentOperation(Token, Type, Identifier, TokenCredentials)
         End Function
         
-        Public Function GetCurrentOperationAsync(ByVal Token As String, ByVal Type As Integer, ByVal Identifier As String, ByVal TokenCredentials As LockdownUpdateService.SoftwareUpdateService.AccessTokenAnswerComponents) As System.Threading.Tasks.Task(Of LockdownUpdateService.SoftwareUpdateService.wsUpdateGetOperationResponse) Implements LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService.GetCurrentOperationAsync
+        Public Function GetCurrentOperationAsync(ByVal Token As String, ByVal Type As Integer, ByVal Identifier As String, ByVal TokenCredentials As Global.LockdownUpdateService.SoftwareUpdateService.AccessTokenAnswerComponents) As System.Threading.Tasks.Task(Of Global.LockdownUpdateService.SoftwareUpdateService.wsUpdateGetOperationResponse) Implements Global.LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService.GetCurrentOperationAsync
             Return MyBase.Channel.GetCurrentOperationAsync(Token, Type, Identifier, TokenCredentials)
         End Function
         
-        Public Function OperationComplete(ByVal Token As String, ByVal Type As Integer, ByVal Identifier As String, ByVal Operation As Integer, ByVal TokenCredentials As LockdownUpdateService.SoftwareUpdateService.AccessTokenAnswerComponents) As LockdownUpdateService.SoftwareUpdateService.wsUpdateOperationCompleteReponse Implements LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService.OperationComplete
+        Public Function OperationComplete(ByVal Token As String, ByVal Type As Integer, ByVal Identifier As String, ByVal Operation As Integer, ByVal TokenCredentials As Global.LockdownUpdateService.SoftwareUpdateService.AccessTokenAnswerComponents) As Global.LockdownUpdateService.SoftwareUpdateService.wsUpdateOperationCompleteReponse Implements Global.LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService.OperationComplete
             Return MyBase.Channel.OperationComplete(Token, Type, Identifier, Operation, TokenCredentials)
         End Function
         
-        Public Function OperationCompleteAsync(ByVal Token As String, ByVal Type As Integer, ByVal Identifier As String, ByVal Operation As Integer, ByVal TokenCredentials As LockdownUpdateService.SoftwareUpdateService.AccessTokenAnswerComponents) As System.Threading.Tasks.Task(Of LockdownUpdateService.SoftwareUpdateService.wsUpdateOperationCompleteReponse) Implements LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService.OperationCompleteAsync
+        Public Function OperationCompleteAsync(ByVal Token As String, ByVal Type As Integer, ByVal Identifier As String, ByVal Operation As Integer, ByVal TokenCredentials As Global.LockdownUpdateService.SoftwareUpdateService.AccessTokenAnswerComponents) As System.Threading.Tasks.Task(Of Global.LockdownUpdateService.SoftwareUpdateService.wsUpdateOperationCompleteReponse) Implements Global.LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService.OperationCompleteAsync
             Return MyBase.Channel.OperationCompleteAsync(Token, Type, Identifier, Operation, TokenCredentials)
         End Function
         
-        Public Function VerifyUpdate(ByVal Token As String, ByVal Type As Integer, ByVal Identifier As String, ByVal Version As String, ByVal TokenCredentials As LockdownUpdateService.SoftwareUpdateService.AccessTokenAnswerComponents) As LockdownUpdateService.SoftwareUpdateService.wsUpdateVerificationReponse Implements LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService.VerifyUpdate
+        Public Function VerifyUpdate(ByVal Token As String, ByVal Type As Integer, ByVal Identifier As String, ByVal Version As String, ByVal TokenCredentials As Global.LockdownUpdateService.SoftwareUpdateService.AccessTokenAnswerComponents) As Global.LockdownUpdateService.SoftwareUpdateService.wsUpdateVerificationReponse Implements Global.LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService.VerifyUpdate
             Return MyBase.Channel.VerifyUpdate(Token, Type, Identifier, Version, TokenCredentials)
         End Function
         
-        Public Function VerifyUpdateAsync(ByVal Token As String, ByVal Type As Integer, ByVal Identifier As String, ByVal Version As String, ByVal TokenCredentials As LockdownUpdateService.SoftwareUpdateService.AccessTokenAnswerComponents) As System.Threading.Tasks.Task(Of LockdownUpdateService.SoftwareUpdateService.wsUpdateVerificationReponse) Implements LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService.VerifyUpdateAsync
+        Public Function VerifyUpdateAsync(ByVal Token As String, ByVal Type As Integer, ByVal Identifier As String, ByVal Version As String, ByVal TokenCredentials As Global.LockdownUpdateService.SoftwareUpdateService.AccessTokenAnswerComponents) As System.Threading.Tasks.Task(Of Global.LockdownUpdateService.SoftwareUpdateService.wsUpdateVerificationReponse) Implements Global.LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService.VerifyUpdateAsync
             Return MyBase.Channel.VerifyUpdateAsync(Token, Type, Identifier, Version, TokenCredentials)
         End Function
         
@@ -338,19 +338,19 @@ Namespace SoftwareUpdateService
         ''' Unlike the update and operation calls, this call and the ones below it take no
         ''' TokenCredentials, only the token.
         ''' </summary>
-        Public Function GetTabletSettings(ByVal Token As String, ByVal Type As Integer, ByVal Identifier As String) As LockdownUpdateService.SoftwareUpdateService.wsUpdateTabletSettings Implements LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService.GetTabletSettings
+        Public Function GetTabletSettings(ByVal Token As String, ByVal Type As Integer, ByVal Identifier As String) As Global.LockdownUpdateService.SoftwareUpdateService.wsUpdateTabletSettings Implements Global.LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService.GetTabletSettings
             Return MyBase.Channel.GetTabletSettings(Token, Type, Identifier)
         End Function
         
-        Public Function GetTabletSettingsAsync(ByVal Token As String, ByVal Type As Integer, ByVal Identifier As String) As System.Threading.Tasks.Task(Of LockdownUpdateService.SoftwareUpdateService.wsUpdateTabletSettings) Implements LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService.GetTabletSettingsAsync
+        Public Function GetTabletSettingsAsync(ByVal Token As String, ByVal Type As Integer, ByVal Identifier As String) As System.Threading.Tasks.Task(Of Global.LockdownUpdateService.SoftwareUpdateService.wsUpdateTabletSettings) Implements Global.LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService.GetTabletSettingsAsync
             Return MyBase.Channel.GetTabletSettingsAsync(Token, Type, Identifier)
         End Function
         
-        Public Function UpdateCurrentVersion(ByVal Token As String, ByVal Type As Integer, ByVal Identifier As String, ByVal Version As String) As LockdownUpdateService.SoftwareUpdateService.wsUpdateVersionResponse Implements LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService.UpdateCurrentVersion
+        Public Function UpdateCurrentVersion(ByVal Token As String, ByVal Type As Integer, ByVal Identifier As String, ByVal Version As String) As Global.LockdownUpdateService.SoftwareUpdateService.wsUpdateVersionResponse Implements Global.LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService.UpdateCurrentVersion
             Return MyBase.Channel.UpdateCurrentVersion(Token, Type, Identifier, Version)
         End Function
         
-        Public Function UpdateCurrentVersionAsync(ByVal Token As String, ByVal Type As Integer, ByVal Identifier As String, ByVal Version As String) As System.Threading.Tasks.Task(Of LockdownUpdateService.SoftwareUpdateService.wsUpdateVersionResponse) Implements LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService.UpdateCurrentVersionAsync
+        Public Function UpdateCurrentVersionAsync(ByVal Token As String, ByVal Type As Integer, ByVal Identifier As String, ByVal Version As String) As System.Threading.Tasks.Task(Of Global.LockdownUpdateService.SoftwareUpdateService.wsUpdateVersionResponse) Implements Global.LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService.UpdateCurrentVersionAsync
             Return MyBase.Channel.UpdateCurrentVersionAsync(Token, Type, Identifier, Version)
         End Function
         
@@ -358,14 +358,14 @@ Namespace SoftwareUpdateService
         ''' This call returns no result, so the caller gets no confirmation that the queued status
         ''' was processed.
         ''' </summary>
-        Public Sub ProcessQueuedStatus(ByVal Token As String, ByVal Identifier As String) Implements LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService.ProcessQueuedStatus
+        Public Sub ProcessQueuedStatus(ByVal Token As String, ByVal Identifier As String) Implements Global.LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService.ProcessQueuedStatus
             MyBase.Channel.ProcessQueuedStatus(Token, Identifier)
         End Sub
         
         ''' <summary>
         ''' The task carries no result, only completion or failure.
         ''' </summary>
-        Public Function ProcessQueuedStatusAsync(ByVal Token As String, ByVal Identifier As String) As System.Threading.Tasks.Task Implements LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService.ProcessQueuedStatusAsync
+        Public Function ProcessQueuedStatusAsync(ByVal Token As String, ByVal Identifier As String) As System.Threading.Tasks.Task Implements Global.LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService.ProcessQueuedStatusAsync
             Return MyBase.Channel.ProcessQueuedStatusAsync(Token, Identifier)
         End Function
         
@@ -373,11 +373,11 @@ Namespace SoftwareUpdateService
         ''' Unlike the other calls, this one identifies the kiosk by its old GUID and computer name
         ''' rather than by Type and Identifier.
         ''' </summary>
-        Public Function RefurbishKiosk(ByVal Token As String, ByVal OldGuid As String, ByVal ComputerName As String) As LockdownUpdateService.SoftwareUpdateService.wsRefurbishResponse Implements LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService.RefurbishKiosk
+        Public Function RefurbishKiosk(ByVal Token As String, ByVal OldGuid As String, ByVal ComputerName As String) As Global.LockdownUpdateService.SoftwareUpdateService.wsRefurbishResponse Implements Global.LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService.RefurbishKiosk
             Return MyBase.Channel.RefurbishKiosk(Token, OldGuid, ComputerName)
         End Function
         
-        Public Function RefurbishKioskAsync(ByVal Token As String, ByVal OldGuid As String, ByVal ComputerName As String) As System.Threading.Tasks.Task(Of LockdownUpdateService.SoftwareUpdateService.wsRefurbishResponse) Implements LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService.RefurbishKioskAsync
+        Public Function RefurbishKioskAsync(ByVal Token As String, ByVal OldGuid As String, ByVal ComputerName As String) As System.Threading.Tasks.Task(Of Global.LockdownUpdateService.SoftwareUpdateService.wsRefurbishResponse) Implements Global.LockdownUpdateService.SoftwareUpdateService.ISoftwareUpdateService.RefurbishKioskAsync
             Return MyBase.Channel.RefurbishKioskAsync(Token, OldGuid, ComputerName)
         End Function
     End Class
