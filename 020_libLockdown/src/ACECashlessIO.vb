@@ -151,7 +151,7 @@ Public Class ACECashlessIO
                         Dim NewIntDetails As InterfaceTransactionDetail
 
                         ' Needs to create a receipt of the ACH
-                        CashDrawerID = _ACEFund.ACHReceipt(GlobalSettings.Database, Nothing, GlobalSettings.CashDrawer.BankAccountID, _TotalMinusFee, "ACE ACH Receipt", Now, Now)
+                        CashDrawerID = _ACEFund.ACHReceipt(GlobalSettings.Database, Nothing, GlobalSettings.CashDrawer.BankAccountID, _TotalMinusFee, "ACE ACH Receipt", Now, Now, Nothing, "", "", False)
 
                         'create transaction in InterfaceTransaction table so we won't re-import next time
                         NewIntDetails = IntDetails.NewInterfaceTransactionDetail

@@ -791,7 +791,7 @@ Public Class AccountList
     ''' list's dataset. Leaving out BypassBankAccountRestriction means True, so no per-user bank
     ''' account limit is applied.
     ''' </summary>
-    Function DBFind(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, ByVal Value As Object)
+    Function DBFind(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, Optional ByVal Value As Object = Nothing)
 
         DBFind(ClearRecords, Type, Value, True)
 
@@ -905,7 +905,7 @@ Public Class AccountList
                 Case DBFindEnum.All
                     Globals.GlobalSettings.AccountCache.CopyInto(_ds, "AccountNumber <> 0 ")
                 Case DBFindEnum.AllByEntitySortASCByAccountID
-                    Globals.GlobalSettings.AccountCache.CopyInto(_ds, "EntityID = " & Value, "AccountID ASC")
+                    Globals.GlobalSettings.AccountCache.CopyInto(_ds, "EntityID = " & CStr(Value), "AccountID ASC")
                 Case Else
                     Throw New Exception("Unknown Type " & Type.ToString)
             End Select

@@ -240,7 +240,7 @@ Public Class PelteViaResidentConversion
             ' balance posts a negative amount.
             Dim Amount As Long = OpenBalance - File.GetPrimaryAccountBalance
             If Amount <> 0 Then
-                File.CashReceipt(GlobalSettings.Database, , Amount, File.Comment, Transaction.AddTypeEnum.Import, DateNow, DateNow, "", 0, 0, False)
+                File.CashReceipt(GlobalSettings.Database, Nothing, Amount, File.Comment, Transaction.AddTypeEnum.Import, DateNow, DateNow, "", 0, 0, False)
             End If
         End If
     End Function
@@ -356,7 +356,7 @@ Public Class AlriVoChecks
         Else
             WriteTo = "IMPORTED CHECK"
         End If
-        Resident.CheckDisbursement(GlobalSettings.Database, Nothing, WriteTo, CLng(_Line.CheckNumber), CLng(_Line.WriteAmount), _Line.Comment, False, True, _Line.DateWritten, _Line.DateWritten, , 0, 0, GlobalSettings.CashDrawer.BankAccountID)
+        Resident.CheckDisbursement(GlobalSettings.Database, Nothing, WriteTo, CLng(_Line.CheckNumber), CLng(_Line.WriteAmount), _Line.Comment, False, True, _Line.DateWritten, _Line.DateWritten, "", 0, 0, GlobalSettings.CashDrawer.BankAccountID, False)
 
 
     End Function

@@ -41,7 +41,7 @@ Public Class AlvoZaKioskSVCWrapper
         Return _WsCLient.UploadATMCommandByATMCode(GetServiceAnswerComponents(Of AccessTokenAnswerComponents)(Creds), Drawer.KioskCode, Command)
     End Function
 
-    Public Function SaveRemoteTransactionsV2(Transactions() As RemoteTransV2) As wsSaveRemoteTransactionV2Response
+    Public Function SaveRemoteTransactionsV2(Transactions() As RemoteTransV2) As wsSaveRemoteTransactionV2Response Implements IAlvoZaKioskSVC.SaveRemoteTransactionsV2
         Return _WsCLient.SaveRemoteTransactionsV2WithCreds(GetServiceAnswerComponents(Of AccessTokenAnswerComponents)(Creds), Transactions.ToList)
     End Function
 

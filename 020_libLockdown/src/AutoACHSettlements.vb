@@ -138,7 +138,7 @@ Public Class AutoACHSettlements
                             Dim ResidentAccountType As ResidentBalanceType.ResidentBalanceTypeEnum = ResidentBalanceType.ResidentBalanceTypeEnum.Savings
                             ' Resident_Savings_2 goes to slot 1 and any other savings account goes
                             ' to slot 2.
-                            If acct.SubAccountKey = Account.SubAccountType.Resident_Savings_2 Then
+                            If acct.SubAccountKey = ResidentBalanceType.ResidentBalanceTypeEnum.Savings Then
                                 cnt = 1
                             Else
                                 cnt = 2
@@ -194,7 +194,7 @@ Public Class AutoACHSettlements
                             For Each acct In accts
                                 If acct.BankAccountID = FromBankAccount.BankAccountID AndAlso acct.SubAccountKey = resident.SubAccountKey Then
 
-                                    If acct.SubAccountKey = Account.SubAccountType.Resident_Savings_2 Then
+                                    If acct.SubAccountKey = ResidentBalanceType.ResidentBalanceTypeEnum.Savings Then
                                         cnt = 1
                                     Else
                                         cnt = 2
@@ -225,7 +225,7 @@ Public Class AutoACHSettlements
                             Dim cnt As Integer = 0
                             For Each acct In accts
                                 If acct.BankAccountID = FromBankAccount.BankAccountID AndAlso acct.SubAccountKey = resident.SubAccountKey Then
-                                    If acct.SubAccountKey = Account.SubAccountType.Resident_Savings_2 Then
+                                    If acct.SubAccountKey = ResidentBalanceType.ResidentBalanceTypeEnum.Savings Then
                                         cnt = 1
                                     Else
                                         cnt = 2
@@ -536,7 +536,7 @@ Public Class AutoACHSettlements
                 accts = SettlementEntity.GetAllResidentSavingsAccounts(False)
                 For Each acct In accts
                     If acct.BankAccountID = FromBankAccount.BankAccountID Then
-                        If acct.SubAccountKey = Account.SubAccountType.Resident_Savings_2 Then
+                        If acct.SubAccountKey = ResidentBalanceType.ResidentBalanceTypeEnum.Savings Then
                             Cnt = 1
                         Else
                             Cnt = 2

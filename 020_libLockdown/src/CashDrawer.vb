@@ -378,7 +378,7 @@ Public Class CashDrawer
     ''' Leaves FillPercent untouched when MaxFillCount is 0 or less, which also avoids dividing by
     ''' zero.
     ''' </summary>
-    Public Sub StoreFillPercent(ByVal Transactions As TransactionList)
+    Public Sub StoreFillPercent(Optional ByVal Transactions As TransactionList = Nothing)
         If (MaxFillCount > 0) Then
             Dim BillCount As Integer = CountOfBillsInAcceptor(Transactions)
             ' 450 bills against a MaxFillCount of 600 give 75. CInt rounds to nearest with ties to
@@ -390,7 +390,7 @@ Public Class CashDrawer
     ''' <summary>
     ''' Nothing means this drawer's uncounted cash transactions are loaded here instead.
     ''' </summary>
-    Public Function CountOfBillsInAcceptor(ByVal Transactions As TransactionList) As Integer
+    Public Function CountOfBillsInAcceptor(Optional ByVal Transactions As TransactionList = Nothing) As Integer
         If Transactions Is Nothing Then
             Transactions = New TransactionList
             Transactions.DBFind(False, TransactionList.DBFindEnum.UncountedCashByDrawer, CashDrawerID)

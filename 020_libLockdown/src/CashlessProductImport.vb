@@ -87,7 +87,7 @@ Public Class CashlessProductImport
 
         _Products.DBFind(True, ProductList.DBFindEnum.AllProducts)
 
-        _ProductGroups.DBFind(ProductGroupList.DBFindEnum.All)
+        _ProductGroups.DBFind(ProductGroupList.DBFindEnum.All, 0)
 
         ' A failed lookup is rethrown with a message that names the setting to check, and the
         ' import does not start.
@@ -287,7 +287,7 @@ Public Class CashlessProductImport
                     Dim ProductPriceList As New ProductPriceList
                     ProductPriceList.DBFind(libLockdown.ProductPriceList.DBFindEnum.ByProductID, P.ProductID)
                     Dim PriceLists As New PriceListList
-                    PriceLists.DBFind(PriceListList.DBFindEnum.All, , True)
+                    PriceLists.DBFind(True, PriceListList.DBFindEnum.All)
                     For Each P1 As PriceList In PriceLists
                         For Each ProductPrice In ProductPriceList
                             If ProductPrice.PriceListID = P1.PriceListID Then

@@ -453,6 +453,7 @@ Public Class Contact
         Unspecified
         Primary
         ClerkOfCourts
+        Alternate = 3
         ResidentEmployer = 4
         AuthorizedContact
         DisbursementContact

@@ -67,7 +67,7 @@ Inherits TableCollectionBase(Of CreditReason)
     ''' Adds filter conditions to the shared GlobalSettings.Database, then runs the query into _ds.
     ''' ClearRecords both empties the list here and is passed on to DBSelectQuery.
     ''' </summary>
-    Public Function DBFind(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, ByVal Value As Object) As Object
+    Public Function DBFind(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, Optional ByVal Value As Object = Nothing) As Object
 
         Dim db As Database = GlobalSettings.Database
         Dim da As IDbDataAdapter = GlobalSettings.Database.TableAdapters.CreditReasons.DataAdapter

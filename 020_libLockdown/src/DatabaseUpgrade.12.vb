@@ -503,7 +503,7 @@ Partial Public Class DatabaseUpgrade
     Private Sub UpgradeVersion380Data(ByRef Database As [clDatabase].Database)
         ' Only the Lockdown debit card library has its card limit set to 0; other libraries keep
         ' theirs.
-        If GlobalSettings.UserOptions.DebitCardLibrary = UserOptions.DebitCardLibraryEnum.Lockdown Then GlobalSettings.UserOptions.MaximumDebitCards = 0
+        If GlobalSettings.UserOptions.DebitCardLibrary = libDebitCards.ModGeneral.DebitLibrary.Caldenex Then GlobalSettings.UserOptions.MaximumDebitCards = 0
 
     End Sub
 

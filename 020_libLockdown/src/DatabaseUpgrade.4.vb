@@ -498,7 +498,7 @@ Partial Public Class DatabaseUpgrade
                 SiteEntity.EntityGroup = FinancialEntity.EntityGroupEnum.CustomerSite
                 SiteEntity.Name = "Main Site"
                 SiteEntity.IsActive = True
-                SiteEntity.OpenEntity(GlobalSettings.Database)
+                SiteEntity.OpenEntity(GlobalSettings.Database, 0, Transaction.AddTypeEnum.Cash, "")
 
                 ' find site tax rate
                 GlobalSettings.LoadSiteProducts()

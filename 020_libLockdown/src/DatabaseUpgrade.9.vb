@@ -348,7 +348,7 @@ Partial Public Class DatabaseUpgrade
             If i > 0 Then
                 newTransactionType = typeList.NewTransactionType()
                 newTransactionType.Name = field.Name
-                newTransactionType.TransactionType = CInt(field.GetValue(Nothing))
+                newTransactionType.ia = CInt(field.GetValue(Nothing))
                 newTransactionType.DBUpdate(Nothing)
             Else
                 i += 1

@@ -340,8 +340,8 @@ Public Class DebitCardsTokenized
             Dim UseAmount As Long
             ' The amount is capped at DebitReleaseAmount and is re-read for each card, so each
             ' card's amount follows what GetReleaseBalance returns after the previous release.
-            UseAmount = Resident.GetReleaseBalance(GlobalSettings.CashDrawer.BankAccountID)
-            If Resident.GetReleaseBalance(GlobalSettings.CashDrawer.BankAccountID) > GlobalSettings.UserOptions.DebitReleaseAmount Then
+            UseAmount = Resident.GetReleaseBalance(GlobalSettings.CashDrawer.BankAccountID, 0, False)
+            If Resident.GetReleaseBalance(GlobalSettings.CashDrawer.BankAccountID, 0, False) > GlobalSettings.UserOptions.DebitReleaseAmount Then
                 UseAmount = GlobalSettings.UserOptions.DebitReleaseAmount
 
             End If

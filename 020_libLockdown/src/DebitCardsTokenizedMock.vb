@@ -57,7 +57,7 @@ Partial Public Class DebitCardsTokenizedMock
         Formatted = Formatted AndAlso RequestInfo.DateOfBirth > #1/1/1900#
         Formatted = Formatted AndAlso RequestInfo.FirstName IsNot Nothing AndAlso RequestInfo.FirstName <> ""
         Formatted = Formatted AndAlso RequestInfo.LastName IsNot Nothing AndAlso RequestInfo.LastName <> ""
-        Formatted = Formatted AndAlso RequestInfo.LockdownTransactionID IsNot Nothing
+        Formatted = Formatted AndAlso RequestInfo.LockdownTransactionID <> 0
         Formatted = Formatted AndAlso RequestInfo.MiddleName IsNot Nothing
         Formatted = Formatted AndAlso RequestInfo.ProxyCardName IsNot Nothing AndAlso RequestInfo.ProxyCardName <> ""
         Formatted = Formatted AndAlso RequestInfo.ResidentGUID IsNot Nothing AndAlso RequestInfo.ResidentGUID <> ""
@@ -188,7 +188,7 @@ Partial Public Class DebitCardsTokenizedMock
         Formatted = Formatted AndAlso RequestInfo.DateOfBirth > #1/1/1900#
         Formatted = Formatted AndAlso RequestInfo.FirstName IsNot Nothing AndAlso RequestInfo.FirstName <> ""
         Formatted = Formatted AndAlso RequestInfo.LastName IsNot Nothing AndAlso RequestInfo.LastName <> ""
-        Formatted = Formatted AndAlso RequestInfo.LockdownTransactionID IsNot Nothing
+        Formatted = Formatted AndAlso RequestInfo.LockdownTransactionID <> 0
         Formatted = Formatted AndAlso RequestInfo.MiddleName IsNot Nothing
         Formatted = Formatted AndAlso RequestInfo.ProxyCardName IsNot Nothing AndAlso RequestInfo.ProxyCardName <> ""
         Formatted = Formatted AndAlso RequestInfo.ResidentGUID IsNot Nothing AndAlso RequestInfo.ResidentGUID <> ""

@@ -93,7 +93,7 @@ Public Class DiagnosticLog
         Catch ex As Exception
             Try
                 If Not GlobalSettings.UserOptions.LogEventsInsteadOfEventViewer Then
-                    EventLogEntry(Me.GetType(), "Failed to write to " & _Source.ToString & " log." & EnvironmentCR & ex.Message, EventLogType.Error)
+                    EventLogEntry(Me.GetType(), "Failed to write to " & _Source.ToString & " log." & Environment.NewLine & ex.Message, EventLogType.Error)
                 End If
             Catch ex2 As Exception
                 ' Ignore failure, since we can't write a message that my log write failed.

@@ -73,7 +73,7 @@ Public Class EISJMSInterface
                     If zResidents.Count < 1 Then
 
                         zResident = zResidents.NewEntity
-                        zResident.PrivilegeLevel = FinancialEntity.PrivilegeLevelEnum.InmateManagement
+                        zResident.PrivilegeLevel = FinancialEntity.PrivilegeLevels.InmateManagement
 
                     Else
                         zResident = zResidents.Item(0)
@@ -133,7 +133,7 @@ Public Class EISJMSInterface
                         If Not zResident.IsActive Then
                             'Reopen only if closed for longer than 1 day
                             If DateTime.Now.AddDays(-1) > zResident.DateClosed Then
-                                zResident.PrivilegeLevel = FinancialEntity.PrivilegeLevelEnum.InmateManagement
+                                zResident.PrivilegeLevel = FinancialEntity.PrivilegeLevels.InmateManagement
                                 zResident.ReopenEntity(zCreateAdmitKit, zCreate2ndAdmitKit)
                             End If
                         End If

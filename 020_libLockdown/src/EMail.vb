@@ -57,7 +57,7 @@ Public Class EMail
         Dim bSucceeded As Boolean
 
 
-        objService = GetAlvoZaKioskSVC()
+        objService = ServiceWrappers.GetAlvoZaKioskSVC()
 
         bSucceeded = objService.TFNotification(GlobalSettings.UserOptions.AlvoZaKioskServiceToken, EmailTo, Subject, Body, IsBodyHTML, EmailFrom)
     End Sub

@@ -151,7 +151,7 @@ Public Class EnterpolLANDAVELInterface
                 rec.PrivilegeLevel = 5
                 rec.EntityGroup = FinancialEntity.EntityGroupEnum.Resident
                 If rec.IsNew Then
-                    rec.OpenEntity(GlobalSettings.Database, , Transaction.AddTypeEnum.Import, "IMPORTED", GlobalSettings.UserOptions.AdmitKitEnabled, DateNow(), DateNow(), , , , GlobalSettings.UserOptions.SecondAdmitKitEnabled)
+                    rec.OpenEntity(GlobalSettings.Database, 0, Transaction.AddTypeEnum.Import, "IMPORTED", GlobalSettings.UserOptions.AdmitKitEnabled, DateNow(), DateNow(), , , , GlobalSettings.UserOptions.SecondAdmitKitEnabled)
                 Else
                     ' An inactive account is reopened only when the release date is 1/1/1900 (also
                     ' the value set when parsing fails) or still in the future. Otherwise the

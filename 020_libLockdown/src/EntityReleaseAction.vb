@@ -210,6 +210,7 @@ Public Class EntityReleaseAction
         Unkown = 0
         ActionType = 1
         OptionType = 2
+        Text = 3
     End Enum
     Public Property ProcessType() As Integer
         Get

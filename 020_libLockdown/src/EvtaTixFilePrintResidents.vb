@@ -96,7 +96,7 @@ Public Class EvtaTixFilePrintResidents
                 Dim Mandatory_Savings_Balance As Integer = Math.Round(Imported.MandatorySavingsBalance * 100)
 
                 If Inmate.IsNew Then
-                    Inmate.OpenEntity(GlobalSettings.Database, , , "IMPORTED BALANCE")
+                    Inmate.OpenEntity(GlobalSettings.Database, 0, Transaction.AddTypeEnum.Import, "IMPORTED BALANCE")
                 Else
                     Inmate.DBUpdate()
                     If ReReopen Then Inmate.ReopenEntity(, )
@@ -115,27 +115,27 @@ Public Class EvtaTixFilePrintResidents
                 Dim Mandatory_Savings_Balance_Difference As Long = CLng(Mandatory_Savings_Balance - Inmate.GetResidentAccountBalance(ResidentBalanceType.ResidentBalanceTypeEnum.Savings, GlobalSettings.SavingsCashDrawer.BankAccountID))
 
                 If Primary_Balance > 0 Then
-                    Inmate.CashReceipt(GlobalSettings.Database, , Primary_Balance, Inmate.Comment, , , DateNow)
+                    Inmate.CashReceipt(GlobalSettings.Database, Nothing, Primary_Balance, Inmate.Comment, , , DateNow)
                 End If
 
                 ' Each savings increase is first received as cash and then moved into savings. The
                 ' transfer uses the receipt transaction looked up by its ID.
                 If Memo_Balance_Difference > 0 Then
-                    Dim TranID As Integer = Inmate.CashReceipt(GlobalSettings.Database, , Memo_Balance_Difference, Inmate.Comment, , , DateNow)
+                    Dim TranID As Integer = Inmate.CashReceipt(GlobalSettings.Database, Nothing, Memo_Balance_Difference, Inmate.Comment, , , DateNow)
                     colTransactions.DBFind(True, TransactionList.DBFindEnum.TransactionByID, TranID)
-                    Inmate.TransferToSavings(GlobalSettings.Database, colTransactions(0), Memo_Balance_Difference, "Transfer to Unsettled MandatorySavings")
+                    Inmate.TransferToSavings(GlobalSettings.Database, colTransactions(0), Memo_Balance_Difference, "Transfer to Unsettled MandatorySavings", False, DateNow, DateNow, "", 0, 0, GlobalSettings.CashDrawer.BankAccountID, False)
                 End If
                 ' The receipt and the transfer both use the savings cash drawer and its bank
                 ' account. The transfer targets the secondary savings type.
                 If Voluntary_Savings_Balance_Difference > 0 Then
-                    Dim TranID As Integer = Inmate.CashReceipt(GlobalSettings.Database, , Voluntary_Savings_Balance_Difference, Inmate.Comment, , , DateNow, , , , , , , CInt(GlobalSettings.SavingsCashDrawer.CashDrawerID))
+                    Dim TranID As Integer = Inmate.CashReceipt(GlobalSettings.Database, Nothing, Voluntary_Savings_Balance_Difference, Inmate.Comment, , , DateNow, , , , , , , CInt(GlobalSettings.SavingsCashDrawer.CashDrawerID))
                     colTransactions.DBFind(True, TransactionList.DBFindEnum.TransactionByID, TranID)
-                    Inmate.TransferToSavings(GlobalSettings.Database, colTransactions(0), Voluntary_Savings_Balance_Difference, "Transfer to VoluntarySavings", , , , , , , GlobalSettings.SavingsCashDrawer.BankAccountID, , ResidentBalanceType.ResidentBalanceTypeEnum.SavingsSecondary)
+                    Inmate.TransferToSavings(GlobalSettings.Database, colTransactions(0), Voluntary_Savings_Balance_Difference, "Transfer to VoluntarySavings", False, DateNow, DateNow, "", 0, 0, GlobalSettings.SavingsCashDrawer.BankAccountID, False, ResidentBalanceType.ResidentBalanceTypeEnum.SavingsSecondary)
                 End If
                 If Mandatory_Savings_Balance_Difference > 0 Then
-                    Dim TranID As Integer = Inmate.CashReceipt(GlobalSettings.Database, , Mandatory_Savings_Balance_Difference, Inmate.Comment, , , DateNow, , , , , , , CInt(GlobalSettings.SavingsCashDrawer.CashDrawerID))
+                    Dim TranID As Integer = Inmate.CashReceipt(GlobalSettings.Database, Nothing, Mandatory_Savings_Balance_Difference, Inmate.Comment, , , DateNow, , , , , , , CInt(GlobalSettings.SavingsCashDrawer.CashDrawerID))
                     colTransactions.DBFind(True, TransactionList.DBFindEnum.TransactionByID, TranID)
-                    Inmate.TransferToSavings(GlobalSettings.Database, colTransactions(0), Mandatory_Savings_Balance_Difference, "Transfer to MandatorySavings", , , , , , , GlobalSettings.SavingsCashDrawer.BankAccountID, , ResidentBalanceType.ResidentBalanceTypeEnum.Savings)
+                    Inmate.TransferToSavings(GlobalSettings.Database, colTransactions(0), Mandatory_Savings_Balance_Difference, "Transfer to MandatorySavings", False, DateNow, DateNow, "", 0, 0, GlobalSettings.SavingsCashDrawer.BankAccountID, False, ResidentBalanceType.ResidentBalanceTypeEnum.Savings)
                 End If
 
                 ' All receipts are posted before any charge. Each negative difference is billed

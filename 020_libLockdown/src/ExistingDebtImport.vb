@@ -93,7 +93,7 @@ Public Class ExistingDebtImport
             If Not _FoundResidents.Contains(FE.ResidentIDString) Then
                 If FE.GetDebtAccount(_OWeToFund).Balance > 0 Then
                     TL = New TransactionList
-                    TL.DBFind(True, TransactionList.DBFindEnum.ActiveBillsByPrimaryAndSecEntities, FE.EntityID, _OWeToFund.EntityID)
+                    TL.DBFind(True, TransactionList.DBFindEnum.ActiveBillsByPrimaryAndSecEntities, FE.EntityID, _OWeToFund.EntityID, Nothing)
                     For Each bl As Transaction In TL
                         bl.Void(Nothing, "Automatic Debt Void based on TAG Import", False, DateNow, DateNow, , , Nothing)
                     Next
@@ -205,7 +205,7 @@ Public Class ExistingDebtImport
         Dim Voided As Boolean = False
         If _PaymentTransactions.Count() = 0 Then
             Dim BillList As TransactionList = New TransactionList
-            BillList.DBFind(True, TransactionList.DBFindEnum.ActiveBillsByPrimaryAndSecEntities, Resident.EntityID, _OWeToFund.EntityID)
+            BillList.DBFind(True, TransactionList.DBFindEnum.ActiveBillsByPrimaryAndSecEntities, Resident.EntityID, _OWeToFund.EntityID, Nothing)
             For Each Bill As Transaction In BillList
                 If Not Voided Then
                     If Bill.WriteAmount - Bill.ClrAmount >= Math.Abs(FileDebt - Resident.GetDebtAccount(_OWeToFund).Balance) Then

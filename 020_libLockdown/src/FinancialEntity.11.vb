@@ -206,8 +206,8 @@ InvoiceHandheldOrders(Database, IsOnsite, "", "", BankAccount, CustomerSiteID)
             ' which is why it is looked up separately below.
             Invoice = Me.GetOpenInvoice(Database, False, IsOnsite, False, True, HHGUIDReference, Nothing, _TransDate, _PostingDate, BankAccount, CustomerSiteID, False, NewPostingID)
             ' These relay progress while PostOrders runs and are detached right after it returns.
-            AddHandler Invoice.MaximumChanged, AddressOf Me.HandheldMaximumChangedHandler
-            AddHandler Invoice.ProgressUpdate, AddressOf Me.HandheldProgressUpdateHandler
+            AddHandler Invoice.MaximumChanged, AddressOf Me.MaximumChangedHandler
+            AddHandler Invoice.ProgressUpdate, AddressOf Me.ProgressUpdateHandler
             InvoiceTransactions.DBFind(True, TransactionList.DBFindEnum.InvoiceTransByInvoiceID, Invoice.InvoiceID)
             If InvoiceTransactions.Count > 0 Then
                 InvoiceTransaction = InvoiceTransactions.Item(0)
@@ -228,8 +228,8 @@ InvoiceHandheldOrders(Database, IsOnsite, "", "", BankAccount, CustomerSiteID)
             ' Assumes the lookup by the onsite customer's EntityID returns at least one row.
             CustomerSiteFin = CustomerSite.Item(0)
             PostingSuccessful = Invoice.PostOrders(InvoiceTransaction, False, HHIndigentGUID, CustomerSiteFin, Nothing, BankAccount, Nothing)
-            RemoveHandler Invoice.MaximumChanged, AddressOf Me.HandheldMaximumChangedHandler
-            RemoveHandler Invoice.ProgressUpdate, AddressOf Me.HandheldProgressUpdateHandler
+            RemoveHandler Invoice.MaximumChanged, AddressOf Me.MaximumChangedHandler
+            RemoveHandler Invoice.ProgressUpdate, AddressOf Me.ProgressUpdateHandler
             ' PostOrders returns False when it posted nothing. The exception rolls back the
             ' posting and invoice made earlier in this transaction.
             If Not PostingSuccessful Then
@@ -354,7 +354,7 @@ InvoiceHandheldOrders(Database, IsOnsite, "", "", BankAccount, CustomerSiteID)
             If Not GlobalSettings.UserOptions.BlockOrdering Then
                 If GlobalSettings.UserOptions.FileTransferEnabled And Not GlobalSettings.UserOptions.IsWarehouse Then
                     Dim ws As New WebServices(CStr(GlobalSettings.UserOptions.EmailSiteCode), GlobalSettings.UserOptions.LockdownTransferEndpoint, GlobalSettings.UserOptions.LockdownTransferAccessToken, GlobalSettings.UserOptions.EmailSiteCode.ToString(), _
-                        If(GlobalSettings.UserOptions.WebserviceFileTransferEnabled, WebServices.FileTransferMethodEnum.WebService, WebServices.FileTransferMethodEnum.FTP), _
+                        If(GlobalSettings.UserOptions.WebserviceFileTransferEnabled, WebServices.FileTransferMethodEnum.WebService, WebServices.FileTransferMethodEnum.LOFTS), _
                         GlobalSettings.UserOptions.CustomerSitePassword, GlobalSettings.UserOptions.WarehouseCode, GlobalSettings.UserOptions.WarehousePassword, GlobalSettings.UserOptions.WebServiceEndpoint, _
                         GlobalSettings.StationConfig.SiteFolder, ProxyServer, ProxyPort, ProxyUser, ProxyPassword, ProxyDomain)
                     Dim Files As String() = ws.GetFiles(GlobalSettings.Site.Code, GlobalSettings.Site.Code, WebServices.FileTransferType.DownloadProducts)

@@ -420,7 +420,7 @@ Partial Public Class FinancialEntity
 
                 'cleanup primary cash acct if necessary
                 Dim AcctList As New AccountList
-                AcctList.DBFindAccount(True, AccountList.AccountType.ASSET_ENTITY_BALANCES, Me, Nothing, 1,
+                AcctList.DBFindAccount(True, AccountList.AccountType.LIAB_RESIDENT_BALANCES, Me, Nothing, 1,
                     PrimaryBankAccountID, True)
 
             ElseIf EntityGroup = EntityGroupEnum.SiteFund Then
@@ -644,14 +644,16 @@ Partial Public Class FinancialEntity
 
     End Function
 
-    Public Function CreateBond(ParentTrans As Transaction, PayToEntity As FinancialEntity, Amount As Int64, BondType As Transaction.BondTypes, _
-                               Comment As String, CaseNumber As String, WarrantNumber As String, CitationNumber As String, ArrestNumber As String, _
-                               CauseNumber As String, Condition1 As Boolean, Condition2 As Boolean, Condition3 As Boolean, CustomCondition As String, _
-                               CourtDate As Date, Courtroom As String, CourtContactID As Integer, ByVal DateWritten As Date, ByVal DatePosted As Date, _
-                               ByVal GUIDReference As String, FeeAmount As Integer, SecondFeeAmount As Integer, UsePercentDeposit As Boolean, _
-                               BondOffenseDate As Date) As Int64
+    Public Function CreateBond(Optional ParentTrans As Transaction = Nothing, Optional PayToEntity As FinancialEntity = Nothing, Optional Amount As Int64 = 0, Optional BondType As Transaction.BondTypes = Transaction.BondTypes.Cash, _
+                               Optional Comment As String = "", Optional CaseNumber As String = "", Optional WarrantNumber As String = "", Optional CitationNumber As String = "", Optional ArrestNumber As String = "", _
+                               Optional CauseNumber As String = "", Optional Condition1 As Boolean = False, Optional Condition2 As Boolean = False, Optional Condition3 As Boolean = False, Optional CustomCondition As String = "", _
+                               Optional CourtDate As Date = Nothing, Optional Courtroom As String = "", Optional CourtContactID As Integer = 0, Optional ByVal DateWritten As Date = Nothing, Optional ByVal DatePosted As Date = Nothing, _
+                               Optional ByVal GUIDReference As String = "", Optional FeeAmount As Integer = 0, Optional SecondFeeAmount As Integer = 0, Optional UsePercentDeposit As Boolean = False, _
+                               Optional BondOffenseDate As Date = Nothing) As Int64
 
         Dim rv As Int64 = -1
+        If DateWritten = Nothing Then DateWritten = DateNow()
+        If DatePosted = Nothing Then DatePosted = DateWritten
         Dim Trans As Transaction
 
         ' Amounts of zero or less are refused; nothing is written.

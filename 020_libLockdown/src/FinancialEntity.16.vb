@@ -327,11 +327,11 @@ Partial Public Class FinancialEntity
 	End Function
 	''' <summary>
 	''' The short form the imports and conversions call: the bill, its payee, amount, comment, type
-	''' and bank account, with the invoice and dates optional (now when left out); every other
+	''' and bank account, with the invoice, dates (now when left out) and GUID reference optional; every other
 	''' argument takes the BillInternalParameters default.
 	''' </summary>
-	Public Function BillInternal(Optional ByVal ParentTrans As Transaction = Nothing, Optional ByVal PayToEntity As FinancialEntity = Nothing, Optional ByVal Amount As Long = 0, Optional ByVal Comment As String = "", Optional ByVal Type As Transaction.BillTypeEnum = Transaction.BillTypeEnum.SalesFees, Optional ByVal OverrideBankAccountID As Integer = 0, Optional ByVal InvoiceID As Long = 0, Optional ByVal DateWritten As DateTime = Nothing, Optional ByVal DatePosted As DateTime = Nothing) As Long
-		Dim Parameters As New BillInternalParameters With {.PayToEntity = PayToEntity, .NonTaxableAmount = Amount, .Comment = Comment, .Type = Type, .BankAccountID = OverrideBankAccountID, .InvoiceID = InvoiceID}
+	Public Function BillInternal(Optional ByVal ParentTrans As Transaction = Nothing, Optional ByVal PayToEntity As FinancialEntity = Nothing, Optional ByVal Amount As Long = 0, Optional ByVal Comment As String = "", Optional ByVal Type As Transaction.BillTypeEnum = Transaction.BillTypeEnum.SalesFees, Optional ByVal OverrideBankAccountID As Integer = 0, Optional ByVal InvoiceID As Long = 0, Optional ByVal DateWritten As DateTime = Nothing, Optional ByVal DatePosted As DateTime = Nothing, Optional ByVal GUIDReference As String = "") As Long
+		Dim Parameters As New BillInternalParameters With {.PayToEntity = PayToEntity, .NonTaxableAmount = Amount, .Comment = Comment, .Type = Type, .BankAccountID = OverrideBankAccountID, .InvoiceID = InvoiceID, .GUIDReference = GUIDReference}
 		If DateWritten <> Nothing Then Parameters.DateWritten = DateWritten
 		If DatePosted <> Nothing Then Parameters.DatePosted = DatePosted
 		Return BillInternal(ParentTrans, Parameters)

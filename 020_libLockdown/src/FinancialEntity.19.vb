@@ -675,7 +675,7 @@ Partial Public Class FinancialEntity
     End Function
 
     Public Function AutoTransaction(ByRef PayToEntity As FinancialEntity, ByVal Amount As Long, ByVal IsProrated As Boolean, ByVal Comment As String, _
-                                    ByVal Type As TransactionType, ByVal DateStart As Date, ByVal DateEnd As Date, ByVal WeekStart As DayOfWeek, _
+                                    ByVal Type As Transaction.TransactionType, ByVal DateStart As Date, ByVal DateEnd As Date, ByVal WeekStart As DayOfWeek, _
                                     ByVal PeriodType As libLockdown.AutoTransaction.PeriodTypeEnum, ByVal TagID As Integer) As Long
         ' Defaults down the overload chain: TotalAmount 0 and ByEndDate here, then RestrictionID
         ' 0, PeriodLength 1, CollectionAmountThreshold 0, UseFixedDailyRate False and
@@ -685,7 +685,7 @@ Partial Public Class FinancialEntity
     End Function
 
     Public Function AutoTransaction(ByRef PayToEntity As FinancialEntity, ByVal Amount As Long, ByVal IsProrated As Boolean, ByVal Comment As String, _
-                                    ByVal Type As TransactionType, ByVal DateStart As Date, ByVal DateEnd As Date, ByVal WeekStart As DayOfWeek, _
+                                    ByVal Type As Transaction.TransactionType, ByVal DateStart As Date, ByVal DateEnd As Date, ByVal WeekStart As DayOfWeek, _
                                     ByVal PeriodType As libLockdown.AutoTransaction.PeriodTypeEnum, ByVal TagID As Integer, ByVal TotalAmount As Integer, _
                                     ByVal ProcessingMethod As libLockdown.AutoTransaction.ProcessingMethods) As Long
         Return Me.AutoTransaction(PayToEntity, Amount, IsProrated, Comment, Type, DateStart, DateEnd, WeekStart, PeriodType, TagID, _
@@ -693,7 +693,7 @@ Partial Public Class FinancialEntity
     End Function
 
     Public Function AutoTransaction(ByRef PayToEntity As FinancialEntity, ByVal Amount As Long, ByVal IsProrated As Boolean, ByVal Comment As String, _
-                                    ByVal Type As TransactionType, ByVal DateStart As Date, ByVal DateEnd As Date, ByVal WeekStart As DayOfWeek, _
+                                    ByVal Type As Transaction.TransactionType, ByVal DateStart As Date, ByVal DateEnd As Date, ByVal WeekStart As DayOfWeek, _
                                     ByVal PeriodType As libLockdown.AutoTransaction.PeriodTypeEnum, ByVal TagID As Integer, ByVal TotalAmount As Integer, _
                                     ByVal ProcessingMethod As libLockdown.AutoTransaction.ProcessingMethods, ByVal RestrictionID As Integer) As Long
         Return Me.AutoTransaction(PayToEntity, Amount, IsProrated, Comment, Type, DateStart, DateEnd, WeekStart, PeriodType, TagID, _
@@ -701,7 +701,7 @@ Partial Public Class FinancialEntity
     End Function
 
     Public Function AutoTransaction(ByRef PayToEntity As FinancialEntity, ByVal Amount As Long, ByVal IsProrated As Boolean, ByVal Comment As String, _
-                                    ByVal Type As TransactionType, ByVal DateStart As Date, ByVal DateEnd As Date, ByVal WeekStart As DayOfWeek, _
+                                    ByVal Type As Transaction.TransactionType, ByVal DateStart As Date, ByVal DateEnd As Date, ByVal WeekStart As DayOfWeek, _
                                     ByVal PeriodType As libLockdown.AutoTransaction.PeriodTypeEnum, ByVal TagID As Integer, ByVal TotalAmount As Integer, _
                                     ByVal ProcessingMethod As libLockdown.AutoTransaction.ProcessingMethods, ByVal RestrictionID As Integer, _
                                     ByVal PeriodLength As Integer) As Long
@@ -710,7 +710,7 @@ Partial Public Class FinancialEntity
     End Function
 
     Public Function AutoTransaction(ByRef PayToEntity As FinancialEntity, ByVal Amount As Long, ByVal IsProrated As Boolean, ByVal Comment As String, _
-                                    ByVal Type As TransactionType, ByVal DateStart As Date, ByVal DateEnd As Date, ByVal WeekStart As DayOfWeek, _
+                                    ByVal Type As Transaction.TransactionType, ByVal DateStart As Date, ByVal DateEnd As Date, ByVal WeekStart As DayOfWeek, _
                                     ByVal PeriodType As libLockdown.AutoTransaction.PeriodTypeEnum, ByVal TagID As Integer, ByVal TotalAmount As Integer, _
                                     ByVal ProcessingMethod As libLockdown.AutoTransaction.ProcessingMethods, ByVal RestrictionID As Integer, _
                                     ByVal PeriodLength As Integer, ByVal CollectionAmountThreshold As Integer) As Long
@@ -719,7 +719,7 @@ Partial Public Class FinancialEntity
     End Function
 
     Public Function AutoTransaction(ByRef PayToEntity As FinancialEntity, ByVal Amount As Long, ByVal IsProrated As Boolean, ByVal Comment As String, _
-                                    ByVal Type As TransactionType, ByVal DateStart As Date, ByVal DateEnd As Date, ByVal WeekStart As DayOfWeek, _
+                                    ByVal Type As Transaction.TransactionType, ByVal DateStart As Date, ByVal DateEnd As Date, ByVal WeekStart As DayOfWeek, _
                                     ByVal PeriodType As libLockdown.AutoTransaction.PeriodTypeEnum, ByVal TagID As Integer, ByVal TotalAmount As Integer, _
                                     ByVal ProcessingMethod As libLockdown.AutoTransaction.ProcessingMethods, ByVal RestrictionID As Integer, _
                                     ByVal PeriodLength As Integer, ByVal CollectionAmountThreshold As Integer, _

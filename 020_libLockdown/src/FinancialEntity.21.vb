@@ -391,8 +391,8 @@ Partial Public Class FinancialEntity
 
         Try
             If GlobalSettings.UserOptions.PhoneAllowPhoneTimeRefunds AndAlso GlobalSettings.UserOptions.PhoneAllowPhoneTimePurchases AndAlso GlobalSettings.UserOptions.GTLVACIDebitInterfaceEnabled Then
-                Dim response As GTLVACIPhoneTime.GetInmateInfoResponse
-                If response.GetInmateInfoResult = GTLVACIPhoneTime.TALSALIAResponseCodes.TALSALIAResult_Success Then
+                Dim response As GTLVACIPhoneTime.GetInmateInfoResponse = GTLVACIPhoneTime.GetInmateInfo(Me)
+                If response.GetInmateInfoResult = GTLVACIPhoneTime.GTLVACICompletionCodes.Success Then
                     GTLVACIPhoneTime.GetRefund(Me, response.SiteNumber)
                 Else
                     Throw New Exception("Could not obtain inmate information from DRABEVO SYMERIA")

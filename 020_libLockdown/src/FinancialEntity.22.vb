@@ -272,7 +272,7 @@ Partial Public Class FinancialEntity
             If Me.IsNew OrElse Me.IsActive = False OrElse _Reopened OrElse _VACIPINUpdateRequired Then
                 ' The resident's site is looked up before the export. A nonzero result skips
                 ' the export and queues a GTLVACIInmateCreate retry record in its place.
-                Dim response As GTLVACIPhoneTimeProxy.GetInmateInfoResponse = GTLVACIPhoneTime.GetInmateInfo(Me)
+                Dim response As GTLVACIPhoneTime.GetInmateInfoResponse = GTLVACIPhoneTime.GetInmateInfo(Me)
                 If response.GetInmateInfoResult = 0 Then
                     GTLVACIExport(response.SiteNumber)
                 Else

@@ -176,10 +176,10 @@ Partial Public Class FinancialEntity
 #End Region
 
 #Region "Methods"
-    Public Function CompareInformationFields(ByVal ResidentID As String, ByVal BookingNumber As String, ByVal FirstName As String, ByVal MiddleName As String, ByVal LastName As String, _
-                                         ByVal Suffix As String, ByVal EthnicGroup As String, ByVal Birthdate As DateTime, ByVal BookinDateValue As DateTime, ByVal Location1 As String, ByVal Location2 As String, _
-                                         ByVal Location3 As String, ByVal Location4 As String, ByVal IsActive As Boolean, ByVal SSN As String, ByVal DriversLicense As String, _
-                                         ByVal HeldFor As String, ByVal PhoneOrderID As String, ByVal PIN As String, ByVal Gender As String, ByVal PrivilegeLevel As Integer) As Boolean
+    Public Function CompareInformationFields(ByVal ResidentID As String, Optional ByVal BookingNumber As String = Nothing, Optional ByVal FirstName As String = Nothing, Optional ByVal MiddleName As String = Nothing, Optional ByVal LastName As String = Nothing, _
+                                         Optional ByVal Suffix As String = Nothing, Optional ByVal EthnicGroup As String = Nothing, Optional ByVal Birthdate As DateTime = Nothing, Optional ByVal BookinDateValue As DateTime = Nothing, Optional ByVal Location1 As String = Nothing, Optional ByVal Location2 As String = Nothing, _
+                                         Optional ByVal Location3 As String = Nothing, Optional ByVal Location4 As String = Nothing, Optional ByVal IsActive As Boolean = True, Optional ByVal SSN As String = Nothing, Optional ByVal DriversLicense As String = Nothing, _
+                                         Optional ByVal HeldFor As String = Nothing, Optional ByVal PhoneOrderID As String = Nothing, Optional ByVal PIN As String = Nothing, Optional ByVal Gender As String = Nothing, Optional ByVal PrivilegeLevel As Integer = 0) As Boolean
         ' Passing Nothing for the four address parts skips the primary-contact comparison.
         Return CompareInformationFields(ResidentID, BookingNumber, FirstName, MiddleName, LastName, _
                                          Suffix, EthnicGroup, Birthdate, BookinDateValue, Location1, Location2, _

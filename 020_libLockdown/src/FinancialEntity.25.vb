@@ -58,6 +58,37 @@ Partial Public Class FinancialEntity
         DebitDisburse
         GroupReleaseACH
         DirectDepositDebitDisburse
+        ' The roster interfaces close accounts under their own release names; none of them
+        ' disburses, so each is NoDisburse.
+        Automatic = NoDisburse
+        AutomaticRelease = NoDisburse
+        AutoRelease = NoDisburse
+        Backend = NoDisburse
+        BratevioDirect = NoDisburse
+        Close = NoDisburse
+        Credit = NoDisburse
+        Deactivated = NoDisburse
+        DetentionFacilityRelease = NoDisburse
+        DischargedAccountPaidOff = NoDisburse
+        DOC = NoDisburse
+        DoNotChange = NoDisburse
+        FromImportFile = NoDisburse
+        Import = NoDisburse
+        ModeOfTransportation_Other = NoDisburse
+        MovedTransferred = NoDisburse
+        NoHousingInfo = NoDisburse
+        Other = NoDisburse
+        Purge = NoDisburse
+        REASON_CLOSED_MANUALLY = NoDisburse
+        ReleaseAll = NoDisburse
+        Released = NoDisburse
+        RELEASED_ON_BALANCE = NoDisburse
+        ReleasedAdmin = NoDisburse
+        System = NoDisburse
+        Transfer = NoDisburse
+        Unbond = NoDisburse
+        Unknown = NoDisburse
+        Unspecified = NoDisburse
     End Enum
 
     Public Enum PayrollDeductionFormat
@@ -111,6 +142,8 @@ Partial Public Class FinancialEntity
     Public Enum ResidentSubGroups
         None
         NotHoused
+        ' A housed resident is the plain resident sub group.
+        Housed = None
     End Enum
 
     Public Enum FundSubGroups
@@ -151,6 +184,8 @@ Partial Public Class FinancialEntity
         White
         East_Indian
         Pacific_Islander
+        ' New entities start with no ethnic group recorded.
+        NotUsed = -1
     End Enum
 
     Public Enum BankingFeeTypes
@@ -480,7 +515,7 @@ Partial Public Class FinancialEntity
                         'Errors will be set by the called function
                     End If
 
-                Case ISmartCard.RemoveSmartCardType.ResidentHasCard
+                Case ISmartCard.RemoveSmartCardType.Release
                     If SmartCard Is Nothing Then Throw New Exception("Smart Card Reader must be initialized before release")
                     SmartCard.ReadCard()
                     ' Balance is handed back through the ByRef parameter before validation, so the

@@ -121,7 +121,7 @@ Partial Public Class FinancialEntity
         ' Keeps the range from inverting when the last pay period ends today or later.
         If startDate > DateToday() Then startDate = DateToday()
         endDate = DateToday()
-        jobList.DBFind(True, JobAssignmentsList.DBFindEnum.ByEntityFacilityDateRange, EntityID, GlobalSettings.CurrentFacility.FacilityID, startDate, endDate, "")
+        jobList.DBFind(True, JobAssignmentsList.DBFindEnum.AllByEntityIDAndFacilityIDNoPaymentsInPeriod, EntityID, GlobalSettings.CurrentFacility.FacilityID, startDate, endDate, "")
         If jobList.Count > 0 Then rtn = True
         Return rtn
     End Function

@@ -501,7 +501,7 @@ Partial Public Class FinancialEntity
                 ElseIf ((Amount - bankingFeePaid - secondBankingFeePaid) > 0) AndAlso (AddType = Transaction.AddTypeEnum.Payroll) Then
                     ' Payroll receipts are allocated by the payroll routine instead of the
                     ' normal cash allocation.
-                    WVPayrollAllocation(oReceiptTransaction, (Amount - bankingFeePaid - secondBankingFeePaid), DateWritten, DatePosted, Nothing, True)
+                    WVPayrollAllocation(oReceiptTransaction, (Amount - bankingFeePaid - secondBankingFeePaid), DateWritten, DatePosted, Nothing, True, 0)
 
                     Dim TransactionList As New TransactionList
                     Dim bCollectSavings As Boolean = False

@@ -1014,7 +1014,7 @@ Partial Public Class FinancialEntity
         ' carrying the balance type rather than a balance. Any other type gives one source per
         ' collect-allowance account.
         If Type = CommissaryBalanceSource.Types.Local Then
-            Return {New CommissaryBalanceSource(GetTotalResidentBalance(ResidentBalanceType.ResidentBalanceTypeEnum.Main), Me)}
+            Return {New CommissaryBalanceSource(CInt(GetTotalResidentBalance(ResidentBalanceType.ResidentBalanceTypeEnum.Main)), Me)}
         ElseIf Type = CommissaryBalanceSource.Types.SELROLORProperty Then
             Return {New CommissaryBalanceSource(Me, SELROLORBalanceType)}
         Else

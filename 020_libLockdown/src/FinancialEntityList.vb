@@ -256,7 +256,7 @@ Partial Public Class FinancialEntityList
         DBFindByRestriction(ClearRecords, Type, Value1, Value2, Value3, Restrictions, False, RestrictionLogicalOperator, False)
     End Function
 
-    Public Function DBFindByRestriction(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, ByVal Value1 As Object, ByVal Value2 As Object, ByVal Value3 As Object, ByVal Restrictions As RestrictionList, ByVal bAddUserRestriction As Boolean, ByVal RestrictionLogicalOperator As clDatabase.SearchParameterGroup.LogicalOperationEnum, ByVal CheckIndigent As Boolean) As Object
+    Public Function DBFindByRestriction(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, ByVal Value1 As Object, ByVal Value2 As Object, ByVal Value3 As Object, ByVal Restrictions As RestrictionList, Optional ByVal bAddUserRestriction As Boolean = False, Optional ByVal RestrictionLogicalOperator As clDatabase.SearchParameterGroup.LogicalOperationEnum = clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation, Optional ByVal CheckIndigent As Boolean = False) As Object
         DBFindByRestriction(ClearRecords, Type, Value1, Value2, Value3, Restrictions, bAddUserRestriction, RestrictionLogicalOperator, CheckIndigent, False)
     End Function
 
@@ -303,7 +303,7 @@ Partial Public Class FinancialEntityList
                         For Each rule In rules
                             'This logic checks to see if a rule needs to do an indigent test and then do it only once for the
                             '   rule list.
-                            If rule.IndigentStatus <> RestrictionRule.RestrictionRuleIndigentStatusEnum.DontChange And Not bIndigentTested Then
+                            If rule.IndigentStatus <> RestrictionRule.IndigentStatusOptions.Any And Not bIndigentTested Then
                                 bIndigentTested = True
                                 bg = e2.IsIndigent(DateTime.Now, a)
                             End If

@@ -177,6 +177,8 @@ Partial Public Class FinancialInterface
         OMSWebDeposit = 164
         OMSCommissaryPurchase = 165
         OMSCommissaryRefund = 166
+        GoldPassITS = 167
+        GoldPassITSTFUpload = 168
 
         '200 - 299 - for MO
         CACTASExport_Cash_MO = 200

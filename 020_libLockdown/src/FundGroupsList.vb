@@ -77,7 +77,7 @@ Public Class FundGroupsList
         Return strResult
     End Function
 
-    Public Sub DBFind(Type As DBFindEnum, Value As Object)
+    Public Sub DBFind(Type As DBFindEnum, Optional Value As Object = Nothing)
         Dim db As Database = GlobalSettings.Database
         Dim da As IDbDataAdapter = GlobalSettings.Database.TableAdapters.FundGroups.DataAdapter
 

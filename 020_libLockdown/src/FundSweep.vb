@@ -174,12 +174,12 @@ Public Class FundSweep
                         ' The first payment for a fund creates its entries; later payments add to
                         ' the running totals and the fund's transaction list.
                         If _dctBalances.Contains(_Transaction.SecEntityID) Then
-                            _dctBalances(_Transaction.SecEntityID) += CDbl(_Transaction(Funds.Find(_Transaction.SecEntityID)))
-                            _dctBoundBalances(_Transaction.SecEntityID) += CDbl(_Transaction(Funds.Find(_Transaction.SecEntityID)))
+                            _dctBalances(_Transaction.SecEntityID) += CDbl(MoneyFormatShort(_Transaction.WriteAmount))
+                            _dctBoundBalances(_Transaction.SecEntityID) += CDbl(MoneyFormatShort(_Transaction.WriteAmount))
                             _dctTransactions(_Transaction.SecEntityID).AddRow(_Transaction.DataRow)
                         Else
-                            Dim cash As Double = CDbl(_Transaction(Funds.Find(_Transaction.SecEntityID)))
-                            _dctBalances.Add(_Transaction.SecEntityID, CDbl(_Transaction(Funds.Find(_Transaction.SecEntityID))))
+                            Dim cash As Double = CDbl(MoneyFormatShort(_Transaction.WriteAmount))
+                            _dctBalances.Add(_Transaction.SecEntityID, CDbl(MoneyFormatShort(_Transaction.WriteAmount)))
                             _dctBoundBalances.Add(_Transaction.SecEntityID, cash)
                             _dctInclude.Add(_Transaction.SecEntityID, "False")
                             _dctTransactions.Add(_Transaction.SecEntityID, New TransactionList)

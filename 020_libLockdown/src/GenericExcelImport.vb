@@ -302,7 +302,7 @@ Public Class GenericExcelImport
 
         tmpTrans.DBFind(True, TransactionList.DBFindEnum.UncountedImportsByDrawer, Globals.GlobalSettings.CashDrawer.CashDrawerID)
         If tmpTrans.Count > 0 Then
-            Globals.GlobalSettings.CashDrawer.CloseDrawer(tmpTrans, tmpTrans.TotalCashDrawerAmount, "IMPORT " & DateNow.ToString, DateNow, DateNow)
+            Globals.GlobalSettings.CashDrawer.CloseDrawer(tmpTrans, tmpTrans.TotalCashDrawerAmount, "IMPORT " & DateNow.ToString, DateNow, DateNow, "")
         End If
 
     End Function

@@ -90,7 +90,7 @@ Public Class HESDebtExport
             End If
             _Contacts.DeactivateFilter()
 
-            _Contacts.ActivateFilter("Type = " & Contact.ContactType.Other4, "", DataViewRowState.CurrentRows)
+            _Contacts.ActivateFilter("Type = " & Contact.ContactType.Alternate, "", DataViewRowState.CurrentRows)
             If _Contacts.Count > 0 Then
                 AlternateContact = _Contacts(0)
             End If

@@ -302,7 +302,7 @@ Public Class HomeWAVInterface
             Dim Service As IHomeWAVPhoneService = ServiceWrappers.GetHomeWAVPhoneTimeService(Endpoint, UseLocalFileDebitMock, LockdownTransferAccessToken, EmailSiteCode)
             SetValues()
             ' Entity(LatticeType) selects the resident ID of the requested type.
-            Dim Response As HomeWAVDebitTimeProxy.HomeWAVResponseObject = Service.DebitInquiry(HomeWAVEndpoint, Username, Password, Entity(LatticeType))
+            Dim Response As HomeWAVDebitTimeProxy.HomeWAVResponseObject = Service.DebitInquiry(HomeWAVEndpoint, Username, Password, Entity.PhoneInterfaceResidentID(LatticeType))
             If Response.Success Then
                 strUserInternalResponse = Response.CurrentBalance
             Else

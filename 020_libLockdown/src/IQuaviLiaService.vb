@@ -9,7 +9,7 @@ Public Interface IQuaviLiaService
         ByVal ProxySecurityToken As String, _
         ByVal Endpoint As String, _
         ByVal authAttempt As [Auth], _
-        ByVal acct As [Account] _
+        ByVal acct As QuaviLiaProxy.Account _
     ) As [AccountResponse]
 
     ''' <summary>
@@ -19,7 +19,7 @@ Public Interface IQuaviLiaService
         ByVal ProxySecurityToken As String, _
         ByVal Endpoint As String, _
         ByVal authAttempt As [Auth], _
-        ByVal accts() As [Account] _
+        ByVal accts() As QuaviLiaProxy.Account _
     ) As [AccountResponse]()
 
     Function DebitInquiry( _

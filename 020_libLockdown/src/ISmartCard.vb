@@ -2,6 +2,7 @@
 ''' ResidentID is a Long here, though most other interfaces pass it as a String.
 ''' </summary>
 Public Interface ISmartCard
+    Inherits IDisposable
 
     ''' <summary>
     ''' Values are explicit from 0 to 3, so the default value is Assign.
@@ -45,6 +46,8 @@ Public Interface ISmartCard
     Event LoginPollResult(ByVal sender As Object, ByVal e As ILoginPollResultEventArgs)
 
     Event CardInserted(ByVal sender As Object, ByVal e As EventArgs)
+
+    Event cardremoved As cardremovedEventHandler
 
     ''' <summary>
     ''' Initialize the CardReader (if necessary)

@@ -799,7 +799,7 @@ Public Class InventoryDetailList
         BuildInventoryDetailsForCustomersQuery(DB, da, ProductIDsList, TransactionIDs)
 
 
-        DB.DBSelectQuery(True, _ds, da, "InventoryDetails.InventoryDetailID", , _
+        DB.DBSelectQuery(True, _ds, da, "InventoryDetails.InventoryDetailID", 0, _
                        SearchParameter.ParamTestEnum.NoTest)
     End Sub
 
@@ -867,7 +867,7 @@ Public Class InventoryDetailList
 
         Select Case Type
             Case DBFindEnum.All
-                db.DBSelectQuery(ClearRecords, _ds, da, "InventoryDetails.InventoryDetailID", , _
+                db.DBSelectQuery(ClearRecords, _ds, da, "InventoryDetails.InventoryDetailID", 0, _
                        SearchParameter.ParamTestEnum.NoTest)
             Case DBFindEnum.ByID
                 db.DBSelectQuery(ClearRecords, _ds, da, "InventoryDetailID", Value, _

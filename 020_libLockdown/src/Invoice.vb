@@ -342,7 +342,7 @@ Public Class Invoice
     ''' Indigent orders (HHIndigentGUID, IndigentEntities) are posted like the others, at once
     ''' (PostImmediately).
     ''' </summary>
-    Public Function PostOrders(ByVal InvoiceTransaction As Transaction, ByVal Finalize As Boolean, ByVal HHIndigentGUID As String, ByVal CustomerSite As FinancialEntity, ByVal Residents As FinancialEntityList, ByVal BankAccount As Integer, Optional ByVal PostItemsRestriction As Restriction = Nothing, Optional ByVal PostImmediately As Boolean = False, Optional ByVal Preorders As PreorderList = Nothing, Optional ByVal IndigentEntities As FinancialEntityList = Nothing) As Boolean
+    Public Function PostOrders(ByVal InvoiceTransaction As Transaction, ByVal Finalize As Boolean, ByVal HHIndigentGUID As String, ByVal CustomerSite As FinancialEntity, ByVal Residents As FinancialEntityList, ByVal BankAccount As Integer, Optional ByVal PostItemsRestriction As Restriction = Nothing, Optional ByVal PostImmediately As Boolean = False, Optional ByVal Preorders As PreorderList = Nothing, Optional ByVal IndigentEntities As Dictionary(Of Long, Boolean) = Nothing) As Boolean
         Return PostOrderLines(InvoiceTransaction, Finalize, CustomerSite, Residents, BankAccount, PostItemsRestriction, Preorders)
     End Function
 

@@ -37,7 +37,7 @@ Public Class InvoiceDetailList
     ''' IncludeCreditQty False and MultipleInvoices True. TotalAllTaxes is True with the separate
     ''' tax outputs discarded. Tax-by-subtotal comes from the user options.
     ''' </summary>
-    Public Function GetTotals(ByVal SelectCriteria As String, ByVal FilterGroupID As Long, ByRef SubTotal As Long, ByRef Taxes As Long, ByRef Total As Long, ByRef ItemCount As Long, ByVal ZeroCounts As Boolean, ByVal ExcludeIndigentItems As Boolean) As Long
+    Public Function GetTotals(ByVal SelectCriteria As String, ByVal FilterGroupID As Long, ByRef SubTotal As Long, ByRef Taxes As Long, ByRef Total As Long, ByRef ItemCount As Long, Optional ByVal ZeroCounts As Boolean = True, Optional ByVal ExcludeIndigentItems As Boolean = False) As Long
         Return GetTotals(SelectCriteria, FilterGroupID, SubTotal, Taxes, Total, ItemCount, ZeroCounts, ExcludeIndigentItems, False)
     End Function
 

@@ -129,7 +129,7 @@ Public Class JailGuardianIO
             ' New residents are opened and active ones updated. A released resident who reappears
             ' in the feed is reopened.
             If Resident.IsNew Then
-                Resident.OpenEntity(GlobalSettings.Database, 0, [Enum].Transaction.AddTypeEnum.Import, "IMPORTED", GlobalSettings.UserOptions.AdmitKitEnabled(""), Date.Now, Date.Now, "", 0, 0, GlobalSettings.UserOptions.SecondAdmitKitEnabled(""))
+                Resident.OpenEntity(GlobalSettings.Database, 0, Transaction.AddTypeEnum.Import, "IMPORTED", GlobalSettings.UserOptions.AdmitKitEnabled(""), Date.Now, Date.Now, "", 0, 0, GlobalSettings.UserOptions.SecondAdmitKitEnabled(""))
             Else
                 If Resident.IsActive Then
                     Resident.DBUpdate(Nothing)

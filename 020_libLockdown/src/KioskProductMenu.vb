@@ -91,7 +91,7 @@ Public Class KioskProductMenu
                           Not _restrictionOracle.IsResidentRestrictedFrom(product))
 
         If addProduct Then
-            AddProduct(product)
+            Me.AddProduct(product)
         End If
     End Sub
 

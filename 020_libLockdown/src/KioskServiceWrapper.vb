@@ -65,6 +65,9 @@ Public Class KioskServiceWrapper
     Public Function SaveRemoteTransactionsV2(SecurityToken As String, Transactions() As AlvoZaKioskService.RemoteTransV2) As AlvoZaKioskService.wsSaveRemoteTransactionV2Response Implements IAlvoZaKioskService.SaveRemoteTransactionsV2
         Return _WsClient.SaveRemoteTransactionsV2(SecurityToken, Transactions, WSTokenManager.GetServiceAnswerComponents(Of AlvoZaKioskService.AnswerComponents)(Creds))
     End Function
+    Public Function OfacCheckAccount(SecurityToken As String, AccountGUID As Guid) As AlvoZaKioskService.OfacCheckAccountResponse Implements IAlvoZaKioskService.OfacCheckAccount
+        Return _WsClient.OfacCheckAccount(SecurityToken, AccountGUID, WSTokenManager.GetServiceAnswerComponents(Of AlvoZaKioskService.AnswerComponents)(Creds))
+    End Function
     Public Function WebDepositImported(SecurityToken As String, GCNumber As Integer, ResidentGUID As Guid, Amount As Integer) As AlvoZaKioskService.WebDepositImportedResponse Implements IAlvoZaKioskService.WebDepositImported
         Return _WsClient.WebDepositImported(SecurityToken, GCNumber, ResidentGUID, Amount, WSTokenManager.GetServiceAnswerComponents(Of AlvoZaKioskService.AnswerComponents)(Creds))
     End Function

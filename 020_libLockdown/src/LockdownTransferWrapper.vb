@@ -58,11 +58,11 @@ Public Class LockdownTransferWrapper
     ''' </summary>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Function AuthenticatedRequestTest() As LockdownTransfer.ILockdownTransferwsAuthenticatedResponse
+    Function AuthenticatedRequestTest() As LockdownTransfer.ILockdownTransferwsAuthenticatedResponse Implements ILockdownTransferSvc.AuthenticatedRequestTest
         Return WsClient.AuthenticatedRequestTest(Creds.EncryptedAnswer, Creds.EmailCode)
     End Function
 
-    Function AuthenticatedRequestTest(ByVal token As String) As LockdownTransfer.ILockdownTransferwsAuthenticatedResponse
+    Function AuthenticatedRequestTest(ByVal token As String) As LockdownTransfer.ILockdownTransferwsAuthenticatedResponse Implements ILockdownTransferSvc.AuthenticatedRequestTest
         Dim tokenBytes() As Byte
         Dim encryptedAnswer As String
 
@@ -74,7 +74,7 @@ Public Class LockdownTransferWrapper
 
 #Region "Lockdown Web Imports"
 
-    Public Function UploadResidentCharges(ByVal mStream As System.IO.MemoryStream) As LockdownTransfer.ILockdownTransferwsAuthenticatedResponse
+    Public Function UploadResidentCharges(ByVal mStream As System.IO.MemoryStream) As LockdownTransfer.ILockdownTransferwsAuthenticatedResponse Implements ILockdownTransferSvc.UploadResidentCharges
         Dim offset As Integer = 0
         Dim currentStream As System.IO.MemoryStream
         Dim uploadID As New Guid

@@ -121,7 +121,7 @@ Public Class MelviVioResidentIO
                 ' Here this flag marks only a newly opened account, which cannot yet have a
                 ' primary contact stored.
                 If Resident.IsNew Then
-                    Resident.OpenEntity(GlobalSettings.Database, , , "Imported " & DateNow, GlobalSettings.UserOptions.AdmitKitEnabled, , , , , , GlobalSettings.UserOptions.SecondAdmitKitEnabled)
+                    Resident.OpenEntity(GlobalSettings.Database, 0, Transaction.AddTypeEnum.Import, "Imported " & DateNow, GlobalSettings.UserOptions.AdmitKitEnabled, , , , , , GlobalSettings.UserOptions.SecondAdmitKitEnabled)
                     ReadmitDebitCard = True
                 ElseIf Not Resident.IsActive Then
                     Resident.ReopenEntity(GlobalSettings.UserOptions.AdmitKitEnabled, GlobalSettings.UserOptions.SecondAdmitKitEnabled)

@@ -78,7 +78,7 @@ Public Class MoneyGramACHImport
                 TDList.DBFind(True, InterfaceTransactionDetailList.DBFindEnum.ByInterfaceTransactionID, ImportLineData.TransactionID)
                 ' Only deposits recorded by the MoneyGram deposit interface count, so the same ID
                 ' from another interface is not matched.
-                TDList.ActivateFilter("InterfaceCode = " & InterfaceTransactionDetail.InterfaceCodes.MoneyGramDeposit, "", DataViewRowState.CurrentRows)
+                TDList.ActivateFilter("InterfaceCode = " & InterfaceTransactionDetail.InterfaceCodes.LockdownDepositIO, "", DataViewRowState.CurrentRows)
 
                 ' Support is emailed first, then the exception stops this line.
                 If TDList.Count = 0 Then

@@ -62,8 +62,8 @@ Public Class MoneyGramDepositIO
             Throw New Exception("Must have a valid transaction ID.")
         End If
 
-        ' Relies on the enum order: only values from Deposit to ManualAdjustment are accepted.
-        If ImportLineData.TransactionType < Transaction.AddTypeEnum.Deposit OrElse ImportLineData.TransactionType > Transaction.AddTypeEnum.ManualAdjustment Then
+        ' Relies on the enum order: only the add types from Cash to HoldMoney are accepted.
+        If ImportLineData.TransactionType < Transaction.AddTypeEnum.Cash OrElse ImportLineData.TransactionType > Transaction.AddTypeEnum.HoldMoney Then
             Throw New Exception("Invalid transaction type.")
         End If
 

@@ -41,7 +41,7 @@ Public Class NetdataIO
 				' Long rounds, so 19.99 * 100 still gives 1999.
 				Dim lAmount As Long = ((Balance * 100) - Resident.GetPrimaryAccountBalance)
 				If lAmount <> 0 Then
-					Resident.CashReceipt(Database, , lAmount, Resident.Comment, Transaction.AddTypeEnum.Import, DateNow, DateNow)
+					Resident.CashReceipt(Database, Nothing, lAmount, Resident.Comment, Transaction.AddTypeEnum.Import, DateNow, DateNow)
 				End If
 			End If
 		End If

@@ -58,7 +58,7 @@ Public Class NewWorld2ResidentIO
 					Resident.ReopenEntity()
 				ElseIf Resident.IsActive AndAlso
 						 (importLine.Pod.Trim & importLine.Cell.Trim & importLine.Bed.Trim).Trim.Length = 0 Then
-					Resident.ReleaseResident(dReleaseCode:=FinancialEntity.ResidentReleaseType.Released)
+					Resident.ReleaseResidentOrig(FinancialEntity.ResidentReleaseType.Released)
 				Else
 					Resident.DBUpdate()
 				End If

@@ -83,11 +83,11 @@ Public Class NorthernAccess
                     End If
 
                     If CLng(CurrentImportedBalances.Mandatory) > 0 Then
-                        CurrentResident.TransferToSavings(GlobalSettings.Database, Nothing, CurrentImportedBalances.Mandatory, "Imported Mandatory Savings", True, , , , , , GlobalSettings.SavingsCashDrawer.BankAccountID)
+                        CurrentResident.TransferToSavings(GlobalSettings.Database, Nothing, CurrentImportedBalances.Mandatory, "Imported Mandatory Savings", True, DateNow, DateNow, "", 0, 0, GlobalSettings.SavingsCashDrawer.BankAccountID, False)
                         CurrentImportedBalances.Mandatory = 0
                     End If
                     If CLng(CurrentImportedBalances.Voluntary) > 0 Then
-                        CurrentResident.TransferToSavings(GlobalSettings.Database, Nothing, CurrentImportedBalances.Voluntary, "Imported Voluntary Savings", True, , , , , , GlobalSettings.SavingsCashDrawer.BankAccountID, , ResidentBalanceType.ResidentBalanceTypeEnum.SavingsSecondary)
+                        CurrentResident.TransferToSavings(GlobalSettings.Database, Nothing, CurrentImportedBalances.Voluntary, "Imported Voluntary Savings", True, DateNow, DateNow, "", 0, 0, GlobalSettings.SavingsCashDrawer.BankAccountID, False, ResidentBalanceType.ResidentBalanceTypeEnum.SavingsSecondary)
                         CurrentImportedBalances.Voluntary = 0
                     End If
 

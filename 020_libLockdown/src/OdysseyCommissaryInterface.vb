@@ -39,7 +39,7 @@ Public Class OdysseyCommissaryInterface
     End Enum
 
     Protected Overrides Function ProcessImportLine(ByVal Line As String, ByVal LineNumber As Integer) As String
-        Dim db As Database = Globals.GlobalSettings.Database
+        Dim db As clDatabase.Database = Globals.GlobalSettings.Database
         Dim ImportedLine As ImportLine
         Dim resident As FinancialEntity
         Dim ResidentFromLockDown As FinancialEntityList = New FinancialEntityList
@@ -146,7 +146,7 @@ Public Class OdysseyCommissaryInterface
     Public Event ImportComplete()
 
     Public Function ExportLANDAVELInformation(InvoiceID As Long, StreamExport As Stream, ByRef DebugInformation As String) As String
-        Dim db As Database = Globals.GlobalSettings.Database
+        Dim db As clDatabase.Database = Globals.GlobalSettings.Database
         Dim InvoiceDetails As New InvoiceDetailList
         Dim InvoiceEntities As New FinancialEntityList
         Dim Invoices As New InvoiceList

@@ -441,7 +441,7 @@ Public Class Posting
                             ' balance with an order becomes one web preorder per selected product
                             ' instead.
                             If row.Order Is Nothing Then
-                                fe.CollectAllowanceAdd(Database, t, fe, DatePosted, DatePosted, row.Balance, row.FundingEntityID, "Collect Allowance")
+                                fe.CollectAllowanceAdd(Database, t, fe, DatePosted, DatePosted, row.Balance, row.FundingEntityID, "Collect Allowance", "")
                             Else
                                 If row.Order.ProductList.Length > 0 Then
                                     Dim newpreorders As New PreorderList
@@ -590,7 +590,7 @@ Public Class Posting
             Dim collectaccounts As AccountList = fe.GetCollectAllowanceAccounts
             For Each allowanceaccount As Account In collectaccounts
                 If allowanceaccount.Balance > 0 Then
-                    fe.CollectAllowanceDisburse(Database, Nothing, fe, DatePosted, DatePosted, allowanceaccount.Balance, allowanceaccount.SubAccountKey, "Zeroing out collect allowance after purchase")
+                    fe.CollectAllowanceDisburse(Database, Nothing, fe, DatePosted, DatePosted, allowanceaccount.Balance, allowanceaccount.SubAccountKey, "Zeroing out collect allowance after purchase", "")
                 End If
             Next
         Next

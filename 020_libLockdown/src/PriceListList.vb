@@ -33,7 +33,7 @@ Public Class PriceListList
         ByIDList = 4
     End Enum
 
-    Public Function DBFind(ByVal Type As DBFindEnum, ByVal Value As Object) As Object
+    Public Function DBFind(ByVal Type As DBFindEnum, Optional ByVal Value As Object = Nothing) As Object
         Return DBFind(True, Type, Value)
     End Function
 

@@ -205,7 +205,7 @@ Public Class PrinebexIO
     ''' </summary>
     Private Function ExportLANDAVELFile(ByRef Invoices As InvoiceList, ByVal StreamExport As Stream, ByVal InvoiceID As Integer)
         Dim sw As StreamWriter
-        Dim x As Database = GlobalSettings.Database
+        Dim x As clDatabase.Database = GlobalSettings.Database
         Dim InvoiceDetail As InvoiceDetailList = New InvoiceDetailList
         Dim detail As InvoiceDetail
         Dim entities As New FinancialEntityList

@@ -207,7 +207,7 @@ Public Class ProductGroupList
         All = 0
     End Enum
 
-    Public Function DBFind(ByVal Type As DBFindEnum, ByVal Value As Object) As Object
+    Public Function DBFind(ByVal Type As DBFindEnum, Optional ByVal Value As Object = Nothing) As Object
         Dim db As Database = GlobalSettings.Database
         Dim table As IDbDataAdapter = GlobalSettings.Database.TableAdapters.ProductGroups.DataAdapter
 

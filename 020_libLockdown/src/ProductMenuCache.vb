@@ -137,6 +137,6 @@ Public Class ProductMenuCache
     Public Sub CacheRestrictedItems(ByVal user As FinancialEntity, ByVal productMenu As ProductMenu)
         ' The time-to-live is always 15 minutes, whatever CacheDuration the constructor received.
         Dim result As ProductMenu = CachedFullMenu.Except(productMenu)
-        _ProductMenus.Add(user.GUIDRef, result, _TimeToLiveInMinutes)
+        _ProductMenus.Cache(user.GUIDRef, result, _TimeToLiveInMinutes)
     End Sub
 End Class

@@ -217,7 +217,7 @@ Public Class PropertyGroupList
         ByIDList
     End Enum
 
-    Public Function DBFind(Type As DBFindEnum, Value As Object) As Object
+    Public Function DBFind(Type As DBFindEnum, Optional Value As Object = Nothing) As Object
         Dim sdo As clDatabase.Database = Globals.GlobalSettings.Database
         Dim da As IDbDataAdapter = Globals.GlobalSettings.Database.TableAdapters.PropertyGroup.DataAdapter
 

@@ -65,7 +65,7 @@ Public Class ResidentDepositImport
 					If alvoZaService.TFNotification(GlobalSettings.UserOptions.AlvoZaKioskServiceToken, GlobalSettings.UserOptions.TFSupportEmail, "Problem Importing GC Transaction", "Inmate " & ResidenttoChange.DisplayNameID & " is closed and received a gift card deposit #" & importinfo.TransactionID & ", Site: " & GlobalSettings.Site.Name & ", Facility Card Code: " & GlobalSettings.UserOptions.CreditCardSiteCode & ", Deposit Received " & importinfo.DepositDate.ToString("M/d/yyyy h:mm tt")) Then
 						EventLogEntry(Me.GetType, "Notified Lanlalin of the transaction, no further action needs to be taken.", EventLogType.Information)
 					Else
-						SendMailTF(GlobalSettings.UserOptions.TFSupportEmail, "Problem Importing GC Transaction", "Inmate " & ResidenttoChange.DisplayNameID & " is closed and received a gift card deposit #" & importinfo.TransactionID & ", Site: " & GlobalSettings.Site.Name & ", Facility Card Code: " & GlobalSettings.UserOptions.CreditCardSiteCode & ", Deposit Received " & importinfo.DepositDate.ToString("M/d/yyyy h:mm tt"), False, "")
+						EMail.SendMailTF(GlobalSettings.UserOptions.TFSupportEmail, "Problem Importing GC Transaction", "Inmate " & ResidenttoChange.DisplayNameID & " is closed and received a gift card deposit #" & importinfo.TransactionID & ", Site: " & GlobalSettings.Site.Name & ", Facility Card Code: " & GlobalSettings.UserOptions.CreditCardSiteCode & ", Deposit Received " & importinfo.DepositDate.ToString("M/d/yyyy h:mm tt"), False, "")
 						EventLogEntry(Me.GetType, "Notified Lanlalin of the transaction, no further action needs to be taken.", EventLogType.Information)
 					End If
 				Catch ex As Exception

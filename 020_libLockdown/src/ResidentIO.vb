@@ -122,7 +122,7 @@ Public Class ResidentIO
 			Resident.Gender = Info.Gender
 			Resident.IsActive = True
 			Resident.EntityGroup = FinancialEntity.EntityGroupEnum.Resident
-			Resident.PrivilegeLevel = FinancialEntity.PrivilegeLevelEnum.Inmate
+			Resident.PrivilegeLevel = FinancialEntity.PrivilegeLevels.Inmate
 			If _ImportType = ImportTypes.UseEntityID Then
 				' The EntityID column is made writable just long enough to keep the imported
 				' internal ID, then locked again. Residents imported this way are left inactive.

@@ -132,7 +132,7 @@ Public Class ResidentPropertyList
     End Function
 
 
-    Public Function DBFind(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, ByVal Value As Object, ByVal Value1 As Object, ByVal InventoryEntityID As Integer)
+    Public Function DBFind(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, ByVal Value As Object, Optional ByVal Value1 As Object = Nothing, Optional ByVal InventoryEntityID As Integer = 0)
         With Globals.GlobalSettings.Database
             Dim da As IDbDataAdapter = (Globals.GlobalSettings.Database.TableAdapters.ResidentProperty.DataAdapter)
             ' Enumeration restarts at the first row after a new load.

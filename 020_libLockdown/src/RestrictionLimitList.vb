@@ -144,7 +144,7 @@ Public Class RestrictionLimitList
 
         ' The enum is concatenated as its numeric value. Limits of other types with the same
         ' PropertyGroupID are not matched.
-        rows = _table.Select("RestrictionID = " & RestrictionID.ToString & " AND PropertyGroupID = " & PropertyGroupID.ToString & " AND LimitType = " & RestrictionLimit.RestrictionLimitType.PropertyGroup)
+        rows = _table.Select("RestrictionID = " & RestrictionID.ToString & " AND PropertyGroupID = " & PropertyGroupID.ToString & " AND LimitType = " & RestrictionLimit.RestrictionLimitType.SinglePropertyGroup)
         If rows.GetUpperBound(0) > 0 Then
             Throw New Exception("Multiple restrictionlimits found with the same identifiers.")
         ElseIf rows.GetUpperBound(0) < 0 Then

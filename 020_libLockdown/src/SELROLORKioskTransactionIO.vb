@@ -302,11 +302,11 @@ Public Class SELROLORKioskTransactionIO
             ' lines.
             _FileContents.Append(_KioskTrans.Comment.Replace(";", "").Replace(vbCrLf, "") & ";")
             _FileContents.Append(_KioskTrans.Depositor & ";")
-            _FileContents.Append(_KioskTrans.CCNumber & ";")
+            _FileContents.Append(Convert.ToBase64String(_KioskTrans.CCNumber) & ";")
             _FileContents.Append(_KioskTrans.CCAuthorization & ";")
             _FileContents.Append(_KioskTrans.CCLocation & ";")
             _FileContents.Append(_KioskTrans.CCTransactionID & ";")
-            _FileContents.Append(_KioskTrans.CCExpiration & ";")
+            _FileContents.Append(Convert.ToBase64String(_KioskTrans.CCExpiration) & ";")
             _FileContents.Append(_KioskTrans.EntityID & ";") 'used for testing
             _FileContents.Append(_KioskTrans.GiftCardNumber & ";")
             _FileContents.Append(_KioskTrans.KioskCode & ";")

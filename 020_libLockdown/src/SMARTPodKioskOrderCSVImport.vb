@@ -160,7 +160,7 @@ Public Class SMARTPodKioskOrderCSVImport
 
     ' This is set before SetQuantity so kiosk quantities are applied without restriction checks.
     PreOrder.CheckRestrictions = False
-    PreOrder.SetQuantity(Resident, Quantity, , InventoryProduct)
+    PreOrder.SetQuantity(Resident, Quantity, Nothing, InventoryProduct)
 
     ' A preorder created above is inserted. One passed in from the loaded list is updated.
     If PreOrder.IsNew Then

@@ -385,13 +385,13 @@ Public Class SelvinixResidentImport
                         ' week with end next month keeps the current level.
                         If DiabeticStartDate <= Date.Now And DiabeticStartDate <> #1/1/1900# Then
 
-                            Entity.PrivilegeLevel = libLockdown.FinancialEntity.PrivilegeLevelEnum.Diabetic
+                            Entity.PrivilegeLevel = libLockdown.FinancialEntity.PrivilegeLevels.Diabetic
 
                         End If
 
                         If (DiabeticEndDate <= Date.Now And DiabeticEndDate <> #1/1/1900#) OrElse DiabeticStartDate = #1/1/1900# Then
 
-                            Entity.PrivilegeLevel = libLockdown.FinancialEntity.PrivilegeLevelEnum.Standard
+                            Entity.PrivilegeLevel = libLockdown.FinancialEntity.PrivilegeLevels.Standard
 
                         End If
 

@@ -17,7 +17,7 @@ Public Class SensitiveSearchFormatStruct
             Select Case FieldType
                 ' Only these three field types append Value, so a Custom entry with Value "ABC"
                 ' shows as "Custom - ABC". Underscores in enum names always become spaces.
-                Case modMisc.SensitiveSearchFieldEnum.Birthdate, modMisc.SensitiveSearchFieldEnum.Other, modMisc.SensitiveSearchFieldEnum.Custom
+                Case modMisc.SensitiveSearchFieldEnum.Birthday, modMisc.SensitiveSearchFieldEnum.Other, modMisc.SensitiveSearchFieldEnum.Custom
                     Return FieldType.ToString.Replace("_", " ") & " - " & Value
 
                 Case Else

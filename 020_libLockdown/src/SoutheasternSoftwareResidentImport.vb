@@ -239,9 +239,9 @@ Public Class SoutheasternSoftwareResidentImport
             ElseIf ReturnValue.EthnicGroup.ToUpper.Trim = "H" Then
                 ReturnValue.EthnicGroup = FinancialEntity.EthnicGroupEnum.Hispanic
             ElseIf ReturnValue.EthnicGroup.ToUpper.Trim = "A" Then
-                ReturnValue.EthnicGroup = FinancialEntity.EthnicGroupEnum.Asian
+                ReturnValue.EthnicGroup = FinancialEntity.EthnicGroupEnum.Oriental
             Else
-                ReturnValue.EthnicGroup = FinancialEntity.EthnicGroupEnum.Unknown
+                ReturnValue.EthnicGroup = FinancialEntity.EthnicGroupEnum.Unspecified
             End If
         End If
 

@@ -9,7 +9,7 @@ Public Class SpillmanServiceWrapper
         _SoapReference = New SpillmanSOAP.ProcessXMLService
     End Sub
 
-    Public Overloads Function processXMLDocument(ByVal xml As String) As <System.Xml.Serialization.SoapElement("processXMLDocumentReturn")> String
+    Public Overloads Function processXMLDocument(ByVal xml As String) As <System.Xml.Serialization.SoapElement("processXMLDocumentReturn")> String Implements ISpillmanService.processXMLDocument
         Return _SoapReference.processXMLDocument(xml)
     End Function
 

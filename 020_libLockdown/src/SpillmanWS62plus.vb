@@ -762,7 +762,7 @@ Public Class SpillmanWS62plus
                     ' Only accounts with a zero primary balance are released. Others stay open
                     ' with cleared locations.
                     If Resident.GetPrimaryAccountBalance = 0 Then
-                        Resident.ReleaseResidentOrig(FinancialEntity.ResidentReleaseType.REASON_CLOSED_MANUALLY, "", "Release Inmate", 0, False, Nothing, False, DateNow, DateNow, "", 0, 0, CType(Nothing, FinancialEntity), Globals.GlobalSettings.UserOptions.AutoPaymentRefundEnabled)
+                        Resident.ReleaseResidentOrig(FinancialEntity.ResidentReleaseType.NoDisburse, "", "Release Inmate", 0, False, Nothing, False, DateNow, DateNow, "", 0, 0, CType(Nothing, FinancialEntity), Globals.GlobalSettings.UserOptions.AutoPaymentRefundEnabled)
                         _RecordsClosed += 1
                     End If
                 End If

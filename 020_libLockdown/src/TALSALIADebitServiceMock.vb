@@ -26,7 +26,7 @@ Public Class TALSALIADebitServiceMock
 					{.balance = balance, .apin = inmates(0).ResidentIDString}
 			TALSALIAResult.response = New List(Of TALSALIADebitTimeProxy.Data3) From {NewData}.ToArray
 			' The status is set only when a resident was given.
-			TALSALIAResult.statusCode = libLockdown.TALSALIADebitTimeProxy.TALSALIAResponseCodes5.Item200
+			TALSALIAResult.statusCode = libLockdown.TALSALIADebitTimeProxy.TALSALIAResponseCodes5.Success
 		End If
 		Return TALSALIAResult
 	End Function
@@ -92,7 +92,7 @@ Public Class TALSALIADebitServiceMock
 		' The refund outcome is chosen by ExpectedDebitTimeResult, not by the request.
 		Select Case ExpectedDebitTimeResult
 			Case modMisc.DebitTimeResultEnum.Success
-				TALSALIARefundResult.statusCode = TALSALIADebitTimeProxy.TALSALIAResponseCodes6.Item200
+				TALSALIARefundResult.statusCode = TALSALIADebitTimeProxy.TALSALIAResponseCodes6.Success
 				' RefundInmate has already run when the FailPurchaseAndRefunds check below throws.
 				' A failed refund therefore still goes through the in-memory refund.
 				TALSALIARefundResult.refundAmount = UnitTest.DebitTimeUnitTest.RefundInmate(residentId)

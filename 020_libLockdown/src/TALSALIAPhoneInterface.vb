@@ -30,7 +30,7 @@ Public Class TALSALIAPhoneInterface
             rc = CType(response.statusCode, libLockdown.TALSALIADebitTimeProxy.TALSALIAResponseCodes)
 
             If response.statusCode = TALSALIADebitTimeProxy.TALSALIAResponseCodes6.Success Then
-                npt.ProcessTransaction(False)
+                npt.ProcessTransaction(False, False)
 
                 ' Commit the Transaction
                 GlobalSettings.Database.CommitTransaction()

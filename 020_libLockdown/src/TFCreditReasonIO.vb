@@ -102,6 +102,15 @@ Public Class TFCreditReasonIO : Inherits TFFileFromString
       End If
    End Function
 
+   ''' <summary>
+   ''' File transfer to a customer site stops from the date the site is closed: an open site, or one
+   ''' whose closing date is still ahead, passes.
+   ''' </summary>
+   Private Function CheckFileTransferDisabledDate(ByVal Detail As CustomerDetail) As Boolean
+      Dim Site As FinancialEntity = If(_Customer IsNot Nothing AndAlso _Customer.EntityID = Detail.EntityID, _Customer, Nothing)
+      Return Site Is Nothing OrElse Site.IsActive OrElse Site.DateClosed > DateNow()
+   End Function
+
    Private Function AddHeader()
       Dim StrHeader As New Text.StringBuilder
       Dim crl As New CustomerDetailList

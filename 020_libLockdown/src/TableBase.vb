@@ -158,6 +158,15 @@ Public Class TableBase
 	End Property
 
 	''' <summary>
+	''' True once Delete has marked the row (until the deletion is saved).
+	''' </summary>
+	Public ReadOnly Property IsDeleted() As Boolean
+		Get
+			Return _Baserow.RowState = DataRowState.Deleted
+		End Get
+	End Property
+
+	''' <summary>
 	''' True when the row holds changes not yet saved (new, modified or deleted).
 	''' </summary>
 	Public ReadOnly Property IsDirty() As Boolean

@@ -100,7 +100,7 @@ Public Class TableCollectionBase(Of T As TableBase)
 	''' </summary>
 	''' <param name="ds">DataSet to copy the rows from the table to.</param>
 	''' <param name="filter">SQL filter that describes the rows to copy from the table.</param>
-	Public Sub CopyInto(ByRef ds As DataSet, Optional ByVal filter As String = "", Optional ByVal RowState As DataViewRowState = DataViewRowState.CurrentRows)
+	Public Sub CopyInto(ByVal ds As DataSet, Optional ByVal filter As String = "", Optional ByVal RowState As DataViewRowState = DataViewRowState.CurrentRows)
 		' ImportRow copies each row, with its values and row state, into the first table of ds,
 		' and the originals stay here. An empty filter selects every row.
 		Dim rows() As DataRow = _Basetable.Select(filter, "", RowState)
@@ -109,7 +109,7 @@ Public Class TableCollectionBase(Of T As TableBase)
 		Next
 	End Sub
 
-	Public Sub CopyInto(ByRef ds As DataSet, ByVal filter As String, ByVal sort As String, Optional ByVal RowState As DataViewRowState = DataViewRowState.CurrentRows)
+	Public Sub CopyInto(ByVal ds As DataSet, ByVal filter As String, ByVal sort As String, Optional ByVal RowState As DataViewRowState = DataViewRowState.CurrentRows)
 		Dim rows() As DataRow = _Basetable.Select(filter, sort, RowState)
 		For Each dr As DataRow In rows
 			ds.Tables(0).ImportRow(dr)
@@ -120,7 +120,7 @@ Public Class TableCollectionBase(Of T As TableBase)
 		BaseDataset.Tables(0).ImportRow(DataRow)
 	End Sub
 
-	Public Sub CopyInto(ByRef ds As DataSet, ByVal filter As String, ByVal SelectRows As Boolean, ByVal RowState As DataViewRowState)
+	Public Sub CopyInto(ByVal ds As DataSet, ByVal filter As String, ByVal SelectRows As Boolean, ByVal RowState As DataViewRowState)
 		Dim rows() As DataRow = Nothing
 		If Not SelectRows Then
 			rows = _Basetable.Select(filter, "", RowState)
@@ -396,6 +396,13 @@ Public Class TableCollectionBase(Of T As TableBase)
 			Return False
 		End Get
 	End Property
+
+	''' <summary>
+	''' Moves the list's current row back to the first row; the rows stay.
+	''' </summary>
+	Public Sub Reset()
+		_iCurrentRow = 0
+	End Sub
 
 	Public Sub Clear() Implements System.Collections.IList.Clear, System.Collections.Generic.ICollection(Of T).Clear
 		' DataSet.Clear drops every row in every table without marking them Deleted, unsaved

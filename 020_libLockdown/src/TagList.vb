@@ -52,7 +52,7 @@ Public Class TagList
 	''' ignored for All and AllActive. It is a TagID list for the InList searches, a name for ByName
 	''' and an ID for ByTagID.
 	''' </summary>
-	Public Function DBFind(ByVal Type As DBFindEnum, ByVal Value As Object)
+	Public Function DBFind(ByVal Type As DBFindEnum, Optional ByVal Value As Object = Nothing)
 
 		Dim db As Database = GlobalSettings.Database
 		Dim sda As IDbDataAdapter = GlobalSettings.Database.TableAdapters.Tags.DataAdapter

@@ -16,7 +16,7 @@ Public Class TelmateCommissaryPodServiceWrapper
         Return _WsClient.ConfirmPendingCommissaryTotals(Passthrough)
     End Function
 
-    Public Function GetCommissaryOrder(ByVal TelmateOrderID As String) As CwsOrder
+    Public Function GetCommissaryOrder(ByVal TelmateOrderID As String) As CwsOrder Implements ITelmateCommissaryPodService.GetCommissaryOrder
 
         Return _WsClient.GetCommissaryOrder(TelmateOrderID)
     End Function

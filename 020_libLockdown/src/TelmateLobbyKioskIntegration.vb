@@ -212,9 +212,9 @@ Public Class TelmateLobbyKioskIntegration
                                 Dim TransactionID As Long = 0
                                 If TransferType = TransactionType.Trust Then
                                     ' The amount is converted to cents, e.g. 25.50 becomes 2550.
-                                    TransactionID = kFund.BillInternal(Nothing, Inmate, CLng(curTransfer.amount * 100), kstrDescription, Transaction.BillTypeEnum.TelmateKiosk, Globals.GlobalSettings.CashDrawer.BankAccountID, Nothing, curTransfer.transfer_time, DateTime.Now, "", 0, 0, 0, True, 0, True, True)
+                                    TransactionID = kFund.BillInternal(Nothing, Inmate, CLng(curTransfer.amount * 100), kstrDescription, Transaction.BillTypeEnum.TelmateKiosk, Globals.GlobalSettings.CashDrawer.BankAccountID, Nothing, curTransfer.transfer_time, DateTime.Now, "", 0, 0, 0, True, 0, True, True, Nothing, 0)
                                 ElseIf TransferType = TransactionType.BookingDeposits AndAlso Globals.GlobalSettings.UserOptions.TelmateBookingDepositsEnabled Then
-                                    TransactionID = kFund.BillInternal(Nothing, Inmate, CLng(curTransfer.amount * 100), kstrDescription, Transaction.BillTypeEnum.TelmateKiosk, Globals.GlobalSettings.CashDrawer.BankAccountID, Nothing, curTransfer.transfer_time, DateTime.Now, "", 0, 0, 0, True, 0, True, True)
+                                    TransactionID = kFund.BillInternal(Nothing, Inmate, CLng(curTransfer.amount * 100), kstrDescription, Transaction.BillTypeEnum.TelmateKiosk, Globals.GlobalSettings.CashDrawer.BankAccountID, Nothing, curTransfer.transfer_time, DateTime.Now, "", 0, 0, 0, True, 0, True, True, Nothing, 0)
                                 ElseIf TransferType = TransactionType.Bail AndAlso Globals.GlobalSettings.UserOptions.TelmateBailTransactionsEnabled Then
                                     'bail transaction does not create a credit to the inmate itself instead it creates a credit to bail and a hold in trust
                                     Dim TL As New TransactionList
@@ -225,9 +225,9 @@ Public Class TelmateLobbyKioskIntegration
                                         TL.ActivateFilter("", "WriteAmount ASC", DataViewRowState.CurrentRows)
                                         Dim kBonds As ArrayList = TL.BuildTransactionIDArrayList()
                                         Dim oBonds() As Long = kBonds.ToArray(GetType(Long))
-                                        TransactionID = kFund.BillInternal(Nothing, Inmate, CLng(curTransfer.amount * 100), kstrDescription, Transaction.BillTypeEnum.TelmateKiosk, Globals.GlobalSettings.CashDrawer.BankAccountID, Nothing, curTransfer.transfer_time, DateTime.Now, "", 0, 0, 0, True, 0, True, True, Nothing, True, False, False, oBonds)
+                                        TransactionID = kFund.BillInternal(Nothing, Inmate, CLng(curTransfer.amount * 100), kstrDescription, Transaction.BillTypeEnum.TelmateKiosk, Globals.GlobalSettings.CashDrawer.BankAccountID, Nothing, curTransfer.transfer_time, DateTime.Now, "", 0, 0, 0, True, 0, True, True, Nothing, True, False, False, oBonds, "", False, Nothing, "", "", 0, 0)
                                     Else
-                                        TransactionID = kFund.BillInternal(Nothing, Inmate, CLng(curTransfer.amount * 100), kstrDescription, Transaction.BillTypeEnum.TelmateKiosk, Globals.GlobalSettings.CashDrawer.BankAccountID, Nothing, curTransfer.transfer_time, DateTime.Now, "", 0, 0, 0, True, 0, True, True, Nothing, True, False, True)
+                                        TransactionID = kFund.BillInternal(Nothing, Inmate, CLng(curTransfer.amount * 100), kstrDescription, Transaction.BillTypeEnum.TelmateKiosk, Globals.GlobalSettings.CashDrawer.BankAccountID, Nothing, curTransfer.transfer_time, DateTime.Now, "", 0, 0, 0, True, 0, True, True, Nothing, True, False, True, Nothing, "", False, Nothing, "", "", 0, 0)
                                     End If
                                 Else
                                     Throw New Exception("Invalid Telmate Transfer Type")

@@ -242,7 +242,7 @@ Partial Public Class Transaction
 #Region "Bond Functions"
     Public Shared Sub CancelBond(ByVal Bond As Transaction, ByVal Detail As TransactionDetail, _
                                  ByVal Type As TransactionDetail.BondStatuses, _
-                                 ByVal DateWritten As Date, ByVal DatePosted As Date, ByVal GUIDReference As String)
+                                 ByVal DateWritten As Date, ByVal DatePosted As Date, Optional ByVal GUIDReference As String = "")
         Dim Voider As Transaction
 
         If (Bond.TransactionID <> Detail.TransactionID) Then Throw New BondException("Bond transaction and detail do not match.")

@@ -541,6 +541,8 @@ Partial Public Class Transaction
         ACH = 6
         Payroll = 7
         HoldMoney = 8
+        Deposit = 9
+        ManualAdjustment = 10
     End Enum
 
     Public Enum PayrollType

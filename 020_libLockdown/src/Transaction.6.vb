@@ -150,7 +150,7 @@ Partial Public Class Transaction
         ' unless the option allows them or the caller marks this as an SDC debt payment.
         If GlobalSettings.UserOptions.AllowSDCDebtPayments = False AndAlso SDCDebtPayment = False Then
             If GlobalSettings.UserOptions.DebtCollectionFundID = Bill.SecEntityID Then
-                If GlobalSettings.UserOptions.DebtExportFormat = DebtCollection.ExportType.SDC Then
+                If GlobalSettings.UserOptions.DebtExportFormat = modMisc.DebtExportFormat.SDC Then
                     Throw New Exception("Bill payments are not allowed on SDC Debt")
                 End If
             End If

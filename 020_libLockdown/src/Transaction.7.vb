@@ -66,8 +66,8 @@ Partial Public Class Transaction
     ''' the overload that takes PerformReposting.
     ''' </summary>
     Public Function Void(ByVal ParentVoid As Transaction, ByVal Comment As String, ByVal UseOrigPostDate As Boolean, _
-                     ByVal DateWritten As Date, ByVal DatePosted As Date, ByVal GUIDReference As String, ByVal IsCompleteInProgress As Boolean, _
-                     ByRef RepostTransactions As TransactionList) As Int64
+                     ByVal DateWritten As Date, ByVal DatePosted As Date, Optional ByVal GUIDReference As String = "", Optional ByVal IsCompleteInProgress As Boolean = False, _
+                     Optional ByRef RepostTransactions As TransactionList = Nothing) As Int64
         Return Me.Void(ParentVoid, Comment, UseOrigPostDate, DateWritten, DatePosted, GUIDReference, IsCompleteInProgress, RepostTransactions, True)
     End Function
 

@@ -293,7 +293,7 @@ Public Class TransactionDetailList
       For Each row In rows
         ' A row is counted only when IgnoreCancelled is True and the bond is not cancelled. With
         ' IgnoreCancelled False nothing is counted, so the function returns Nothing.
-        If (IgnoreCancelled = True AndAlso row.BondStatus <> BondStatusEnum.Cancelled) Then
+        If (IgnoreCancelled = True AndAlso row.BondStatus <> TransactionDetail.BondStatuses.Cancelled) Then
           m += 1
           If tdWithoutCancel Is Nothing Then
             tdWithoutCancel = row

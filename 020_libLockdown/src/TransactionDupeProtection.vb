@@ -595,9 +595,9 @@ Public Class TransactionDupeProtectionList
         Dim rowListTransactionDupeProtection As dsTransactionDupeProtections.TransactionDupeProtectionsRow
         If _IsLocked Then
           With _Rows
-            rowListTransactionDupeProtection = DirectCast(.Item(_iCurrentRow), dsTransactionDupeProtections.TransactionDupeProtectionsRow)
+            rowListTransactionDupeProtection = DirectCast(_Rows(_iCurrentRow), dsTransactionDupeProtections.TransactionDupeProtectionsRow)
             Current = New TransactionDupeProtection(rowListTransactionDupeProtection)
-            .Item(_iCurrentRow) = rowListTransactionDupeProtection
+            _Rows(_iCurrentRow) = rowListTransactionDupeProtection
           End With
         Else
           If _ParentList.IsFilterActive Then

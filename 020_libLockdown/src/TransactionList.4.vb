@@ -10,7 +10,7 @@ Partial Public Class TransactionList
     ''' lists already exist. What Value1 to Value4 mean depends on the branch, and unused ones are
     ''' ignored. No value is returned, so callers read the results from this collection.
     ''' </summary>
-    Public Function DBFindV2(ClearRecords As Boolean, Type As DBFindEnum, Value1 As Object, Value2 As Object, Value3 As Object, Value4 As Object)
+    Public Function DBFindV2(ClearRecords As Boolean, Type As DBFindEnum, Value1 As Object, Optional Value2 As Object = Nothing, Optional Value3 As Object = Nothing, Optional Value4 As Object = Nothing)
         ' Criteria are staged on the shared database settings object, so each branch must add all
         ' of its parameters before it calls DBSelectQuery.
         With Globals.GlobalSettings.Database
@@ -664,10 +664,10 @@ Partial Public Class TransactionList
                     .AddSelectParameter("DatePosted", Value3, ParamTestEnum.GreaterThanOrEqual)
                     .AddSelectParameter("DatePosted", Value4, ParamTestEnum.LessThanOrEqual)
                     .DBSelectQuery(ClearRecords, _ds, Adapter)
-                ' If ClearRecords was True, the collection has already been emptied by the time
-                ' this throws.
+                ' Types with one value go to DBFindSingle. If ClearRecords was True, the collection
+                ' has already been emptied by the time an unknown type throws.
                 Case Else
-                    Throw New Exception("Unhandled Multiple Parameter Database Query")
+                    If Not DBFindSingle(ClearRecords, Type, Value1, Adapter) Then Throw New Exception("Unhandled Multiple Parameter Database Query")
             End Select
         End With
 

@@ -49,7 +49,7 @@ Public Class TransactionVoidImport
                     ' match receives the payments.
                     Entities.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, TransactionCursor.PrimaryEntityID)
 
-                    Entities.Item(0).AttemptBillPayments(_BillPaymentCombo, FinancialEntity.BillPaymentTypeEnum.MainBalance, CType(TransactionCursor.BankAccountID, Integer), False, False, False, VoidRemainder, VoidQty)
+                    Entities.Item(0).AttemptBillPayments(_BillPaymentCombo, FinancialEntity.BillPaymentTypeEnum.MainBalance, CType(TransactionCursor.BankAccountID, Integer), False, False, False, VoidRemainder, VoidQty, False)
                 End If
 
             End If

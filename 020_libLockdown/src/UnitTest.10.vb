@@ -400,7 +400,7 @@ Partial Public Class UnitTest
                     ' account. When several accounts map to one slot, the last in list order wins.
                     myAmountList.Item(0) = myEntity.GetPrimaryAccountBalance(_FromBankAccountID) / 100
 
-                    myAccountList = myEntity.GetAllResidentSavingsAccounts
+                    myAccountList = myEntity.GetAllResidentSavingsAccounts(False)
                     If Not myAccountList Is Nothing Then
                         For Each myAccount As Account In myAccountList
                             If myAccount.BankAccountID = _FromBankAccountID Then

@@ -102,8 +102,8 @@ Partial Public Class UnitTest
 
             ' The first stash entry is divided by 100 before comparing, so the token uses the
             ' larger unit. A stored 1250 matches a token of 12.5.
-            If (tList(0) / 100) <> sTokens(6) Then
-                LogSuccess(False, "Amount: " & tList(0) / 100 & " Expected NOT " & sTokens(6))
+            If (tList(0).WriteAmount / 100) <> sTokens(6) Then
+                LogSuccess(False, "Amount: " & tList(0).WriteAmount / 100 & " Expected NOT " & sTokens(6))
                 Exit Function
             End If
 
@@ -143,8 +143,8 @@ Partial Public Class UnitTest
                 End If
                 ' The token is scaled up by 100 to match the stored value. A token of "12.5" is
                 ' compared against 1250.
-                If tList(0) <> (sTokens(2) * 100) Then
-                    LogSuccess(False, "Cash Drawer Amount: " & tList(0) & " Expected NOT " & sTokens(2))
+                If tList(0).WriteAmount <> (sTokens(2) * 100) Then
+                    LogSuccess(False, "Cash Drawer Amount: " & tList(0).WriteAmount & " Expected NOT " & sTokens(2))
                     Exit Function
                 End If
             Else
@@ -152,8 +152,8 @@ Partial Public Class UnitTest
                     LogSuccess(False, "Name: " & cdElement.Name & " CashDrawerID: " & cdElement.CashDrawerID & " Expected NOT " & sTokens(1))
                     Exit Function
                 End If
-                If tList(0) <> (sTokens(2) * 100) Then
-                    LogSuccess(False, "Cash Drawer Amount: " & tList(0) & " Expected NOT " & sTokens(2))
+                If tList(0).WriteAmount <> (sTokens(2) * 100) Then
+                    LogSuccess(False, "Cash Drawer Amount: " & tList(0).WriteAmount & " Expected NOT " & sTokens(2))
                     Exit Function
                 End If
             End If

@@ -809,7 +809,7 @@ Partial Public Class UnitTest
     Private Sub TigerClear()
 
         Try
-            TigerServiceMock.ClearData()
+            ServiceWrappers.TigerServiceMock.ClearData()
             LogSuccess(True, "")
         Catch ex As Exception
             LogSuccess(False, ex.Message)
@@ -820,7 +820,7 @@ Partial Public Class UnitTest
 
         Try
             ' Like the ODIS mock, this needs all sixteen fields after the command name.
-            TigerServiceMock.AddEditInmate(stokens(1), stokens(2), stokens(3), stokens(4), stokens(5), stokens(6), stokens(7), stokens(8), stokens(9), stokens(10), stokens(11), stokens(12), stokens(13), stokens(14), stokens(15), stokens(16))
+            ServiceWrappers.TigerServiceMock.AddEditInmate(stokens(1), stokens(2), stokens(3), stokens(4), stokens(5), stokens(6), stokens(7), stokens(8), stokens(9), stokens(10), stokens(11), stokens(12), stokens(13), stokens(14), stokens(15), stokens(16))
             LogSuccess(True, "")
         Catch ex As Exception
             LogSuccess(False, ex.Message)
@@ -834,7 +834,7 @@ Partial Public Class UnitTest
     Public Sub ParseTigerRemove(sTokens As String())
 
         Try
-            TigerServiceMock.DeleteInmate(sTokens(1))
+            ServiceWrappers.TigerServiceMock.DeleteInmate(sTokens(1))
             LogSuccess(True, "")
         Catch ex As Exception
             LogSuccess(False, ex.Message)

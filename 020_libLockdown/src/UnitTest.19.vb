@@ -82,7 +82,7 @@ Partial Public Class UnitTest
                 ' If no forfeiture entity was found, operationsEntity is still Nothing here and is
                 ' passed on as such. Token 3 is also written below as the GUIDReference that
                 ' ParseSelectForfeiture searches on.
-                trxID = seizedEntity.BillInternal(Nothing, operationsEntity, maxDisbursement, "ABANDONED ACCOUNT FORFEITURE", Transaction.BillTypeEnum.SalesFees, 0, 0, sTokens(2), sTokens(2), sTokens(3), 0, 0, 0, True, 0, True)
+                trxID = seizedEntity.BillInternal(Nothing, operationsEntity, maxDisbursement, "ABANDONED ACCOUNT FORFEITURE", Transaction.BillTypeEnum.SalesFees, 0, 0, sTokens(2), sTokens(2), sTokens(3), 0, 0, 0, True, 0, True, False, Nothing, 0)
 
                 Dim trx As Transaction
                 Dim tList As New TransactionList
@@ -175,7 +175,7 @@ Partial Public Class UnitTest
 
             ' The disbursement date token is used for both date arguments. CDate parses it using
             ' the current culture.
-            forfeitureID = operationsEntity.CheckDisbursement(_Database, Nothing, operationsEntity.CheckPayTo, maxDollarAmount, totalAmount, sTokens(4), False, True, CDate(sTokens(1)), CDate(sTokens(1)), sTokens(5), 0, 0, CInt(sTokens(3)))
+            forfeitureID = operationsEntity.CheckDisbursement(_Database, Nothing, operationsEntity.CheckPayTo, maxDollarAmount, totalAmount, sTokens(4), False, True, CDate(sTokens(1)), CDate(sTokens(1)), sTokens(5), 0, 0, CInt(sTokens(3)), False)
 
             ' The details must be loaded before the loop, because every transaction's Detail is
             ' written with the new disbursement ID.
@@ -400,7 +400,7 @@ Partial Public Class UnitTest
             ' as is, with no trimming.
             pricelists = sTokens(1).Split(",")
             For Each pricelistName As String In pricelists
-                allPricelists.DBFind(False, PriceListList.DBFindEnum.ByName, pricelistName, possibleEntityIDs)
+                allPricelists.DBFind(False, PriceListList.DBFindEnum.ByName, pricelistName)
             Next
 
             pricelistUpdater = New PricelistChange

@@ -219,7 +219,7 @@ Partial Public Class UnitTest
       ' A new employer must be opened first so it has an EntityID before the detail is linked
       ' and saved. For an existing employer only the detail record is saved here.
       If oEmployer.IsNew Then
-        oEmployer.OpenEntity(Globals.GlobalSettings.Database, , , , , DateNow, DateNow)
+        oEmployer.OpenEntity(Globals.GlobalSettings.Database, 0, Transaction.AddTypeEnum.Cash, "", , DateNow, DateNow)
         oEmployerDetail.EntityID = oEmployer.EntityID
       End If
       oEmployerDetail.DBUpdate()
@@ -267,7 +267,7 @@ Partial Public Class UnitTest
         ' Token 3 is passed last, unconverted.
         FinancialEntity.PayrollPayments(Transaction.PayrollType.ByJobAssignment, Nothing, oPayee(0), "PaYrOlL!!!",
                                         Globals.GlobalSettings.CashDrawer.BankAccountID, oJobs, startDate, endDate,
-                                        DateNow, DateNow, sTokens(3))
+                                        DateNow, DateNow, sTokens(3), False)
       End If
 
       LogSuccess(True)
@@ -283,7 +283,7 @@ Partial Public Class UnitTest
 
     Try
       Dim oFund As FinancialEntity
-      Dim oSettings As LocalSettings = Globals.GlobalSettings
+      Dim oSettings As Globals = Globals.GlobalSettings
       oFund = FindEntity(sTokens(1))
       oSettings.UserOptions.ResidentWorkerFundID = oFund.EntityID
       LogSuccess(True)
@@ -512,8 +512,8 @@ Partial Public Class UnitTest
           ' that account's BankAccountID.
           For Each ba As BankAccount In oBankAcctList
             For Each oRestriction In oCurrentOrders
-              oFinEnt.Invoice(Globals.GlobalSettings.Database, "Autopost Testing", , DateNow, DateNow, strComment, , ,
-                          oFinEnt.EntityID, True, oRestriction, Nothing, , ba.BankAccountID)
+              oFinEnt.Invoice(Globals.GlobalSettings.Database, "Autopost Testing", False, DateNow, DateNow, strComment, False, False,
+                          oFinEnt.EntityID, True, oRestriction, Nothing, 0, ba.BankAccountID)
             Next
           Next
 
@@ -631,7 +631,7 @@ Partial Public Class UnitTest
       Dim oTran As Transaction = oTrans.Item(0)
       Dim oTranID As Long = oTran.TransactionID
       FinancialEntity.FinalizeCustomerOrder(oTranID, _CurrentInventory, oTran.CommentOrig,
-                                                    oTran.Reference, oTran.DatePosted, "")
+                                                    oTran.Reference, oTran.DatePosted, "", _CustomerInvoiceDetails)
     End If
   End Sub
 

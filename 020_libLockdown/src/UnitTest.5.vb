@@ -8,7 +8,6 @@ Imports System.Math
 Partial Public Class UnitTest
     Implements IDisposable
 
-    Private _Database As clDatabase.Database
 
     Private Sub ParseOpenCustomerStep(ByVal sTokens() As String)
         Try
@@ -390,7 +389,6 @@ Partial Public Class UnitTest
             LogSuccess(False, ex.Message)
         End Try
     End Sub
-    Private _BillGroupEntities As FinancialEntityList
     Private Sub ParseBillGroupStartStep(ByVal sTokens() As String)
         ' This begins a new group. Resident steps add to the list until the next start, and
         ' billing does not empty it, so a second bill without a start reuses the same residents.
@@ -453,7 +451,6 @@ Partial Public Class UnitTest
         End Try
     End Sub
 
-    Private _PayGroupEntities As FinancialEntityList
     Private Sub ParsePayGroupStartStep(ByVal sTokens() As String)
         _PayGroupEntities.Clear()
         LogSuccess(True, "")

@@ -251,7 +251,7 @@ Partial Public Class UnitTest
 
             If Not (TransactionList Is Nothing) Then
                 Dim tran As Transaction = TransactionList.Item(0)
-                tran.Void(Nothing, sComment, False, dateEffective, dateCutoff, sAdjComment)
+                tran.Void(Nothing, sComment, False, dateEffective, dateCutoff, sAdjComment, False, Nothing)
                 LogSuccess(True)
             End If
         Catch ex As Exception
@@ -497,7 +497,7 @@ Partial Public Class UnitTest
 
         Try
             Drawers = New CashDrawerList
-            bSuccess = Drawers.NewCashDrawer()
+            bSuccess = Drawers.NewCashDrawer() IsNot Nothing
             Drawer = Drawers.Item(0)
             Drawer.Name = sTokens(1)
             Drawer.IsKiosk = CBool(sTokens(4))

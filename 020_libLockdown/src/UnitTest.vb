@@ -53,7 +53,7 @@ Partial Public Class UnitTest
             Case "SUCCESS"
                 eDebitTimeResult = DebitTimeResultEnum.Success
             Case "FAILED"
-                eDebitTimeResult = DebitTimeResultEnum.Failure
+                eDebitTimeResult = DebitTimeResultEnum.Failed
             Case "DUPLICATE"
                 eDebitTimeResult = DebitTimeResultEnum.Duplicate
             Case "OVERAGE"

@@ -106,7 +106,7 @@ Public Class VendorProductList
     ''' Searches only the rows already loaded. When AllowMultiple is True and several rows match,
     ''' the first one in table order is returned.
     ''' </summary>
-    Public Function Find(ByVal Type As FindEnum, ByVal Value As Object, ByVal AllowMultiple As Boolean) As VendorProduct
+    Public Function Find(ByVal Type As FindEnum, ByVal Value As Object, Optional ByVal AllowMultiple As Boolean = False) As VendorProduct
         Dim rows() As clDatabase.dsVendorProducts.VendorProductsRow
 
         Select Case Type

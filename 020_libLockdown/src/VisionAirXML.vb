@@ -165,8 +165,8 @@ Public Class VisionAirXML
         Dim ent As FinancialEntity
         Dim EntityContact As Contact
 
-        Dim FEList As New FinancialEntityList("ViaAirImport")
-        Dim ContactRecords As New ContactList("ViaAirImport")
+        Dim FEList As New FinancialEntityList()
+        Dim ContactRecords As New ContactList()
 
         'find the entity first.
         FEList.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, LineData.JCA.Trim)

@@ -40,7 +40,7 @@ Public Class VisionsResidentImport
 
         Dim AccountingCode As String = ("")
         Dim Quantity As Integer = (0)
-        Dim FEList As New FinancialEntityList("ProcessImportLine")
+        Dim FEList As New FinancialEntityList()
         Dim Importing As Boolean = False
 
         'First check to skip blank lines, and 2 line header
@@ -168,7 +168,7 @@ Public Class VisionsResidentImport
                 If GlobalSettings.UserOptions.LANDAVELEnableClosingAccountsWithFunds OrElse Resident.GetPrimaryAccountBalance = 0 Then
 
                     'close with 0 velue
-                    Resident.ReleaseResidentOrig(FinancialEntity.ResidentReleaseType.DetentionFacilityRelease, , "Automatic Close by Interface",,, 0, False, DateNow, DateNow, AutoPaymentRefundEnabled:=GlobalSettings.UserOptions.AutoPaymentRefundEnabled)
+                    Resident.ReleaseResidentOrig(FinancialEntity.ResidentReleaseType.DetentionFacilityRelease, , "Automatic Close by Interface",,, 0, False, DateNow, DateNow, RefundAutoPayments:=GlobalSettings.UserOptions.AutoPaymentRefundEnabled)
                     ClosedInmates += 1
                 End If
             End If

@@ -169,7 +169,7 @@ Public Class WITS
 
         'mark everyone inactive. if they appear in a file they will be activated
         'WITS groups: 1 = textbook, 2 = bookstore, 3 = medical, 4 = lockdown, 5=programs
-        GlobalSettings.Database.SQLNonQuery("UPDATE Entities SET PrivilegeLevel = -1 WHERE PrivilegeLevel < 99 AND EntityGroup = " & FinancialEntity.EntityGroupEnum.Inmate)
+        GlobalSettings.Database.SQLNonQuery("UPDATE Entities SET PrivilegeLevel = -1 WHERE PrivilegeLevel < 99 AND EntityGroup = " & FinancialEntity.EntityGroupEnum.Resident)
 
     End Function
 

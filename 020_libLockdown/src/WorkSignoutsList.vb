@@ -150,7 +150,7 @@ Public Class WorkSignoutsList
 #End Region
 
 #Region "Public Methods"
-    Public Function Payment(Employers As FinancialEntityList, Entity As FinancialEntity, AddNumber As String, AddType As Transaction.AddTypeEnum, PayOffBillIDs() As Long, ChargeFee As Boolean, Total As Long, GrossTotal As Integer, GuidReference As String, OverrideFeePercent As Integer, ByVal DeductionRules As DeductionRuleList, PayDebt As Boolean, IntervalWorked As Decimal, Comment_ucAdd1 As String) As Object
+    Public Function Payment(Employers As FinancialEntityList, Entity As FinancialEntity, AddNumber As String, AddType As Transaction.AddTypeEnum, PayOffBillIDs() As Long, ChargeFee As Boolean, Total As Long, GrossTotal As Integer, GuidReference As String, OverrideFeePercent As Integer, ByVal DeductionRules As DeductionRuleList, PayDebt As Boolean, IntervalWorked As Decimal, Optional Comment_ucAdd1 As String = "") As Object
         Dim TransactionID As Long
         Dim FeeTotal As Long = 0
         Dim FeePercent As Double = 0

@@ -105,7 +105,7 @@ Public Class ZenbemexFRPImport
 
                     _FinancialEntity.EntityGroup = FinancialEntity.EntityGroupEnum.Resident
                     _FinancialEntity.ResidentIDString = lineh.InmateID
-                    _FinancialEntity.OpenEntity(GlobalSettings.Database)
+                    _FinancialEntity.OpenEntity(GlobalSettings.Database, 0, Transaction.AddTypeEnum.Import, "")
 
                     'Release Resident
                     _FinancialEntity.ReleaseResidentOrig(FinancialEntity.ResidentReleaseType.Released)

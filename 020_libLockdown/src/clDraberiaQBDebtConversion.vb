@@ -159,7 +159,7 @@ Public Class clDraberiaQBDebtConversion
             For Each afl In InmateBills.Values
                 ' All lines in a group share the same ResidentID, so the first line identifies the
                 ' resident.
-                afleList.DBFind(True, FinancialEntityList.DBFindEnum.ByResidentID, CType(afl(0), ImportLine).ResidentID)
+                afleList.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, CType(afl(0), ImportLine).ResidentID)
                 If afleList.Count > 0 Then
                     If afleList(0).SalesTaxRate < 0 Then
 

@@ -158,7 +158,7 @@ Public Class clEmergitechInterface
         ' An existing resident is reopened whenever it is inactive, so any line in the file brings
         ' the account back.
         If rec.IsNew Then
-            rec.OpenEntity(GlobalSettings.Database, , Transaction.AddTypeEnum.Import, "IMPORTED", GlobalSettings.UserOptions.AdmitKitEnabled, My.Computer.Clock.LocalTime, My.Computer.Clock.LocalTime, , , , GlobalSettings.UserOptions.SecondAdmitKitEnabled)
+            rec.OpenEntity(GlobalSettings.Database, 0, Transaction.AddTypeEnum.Import, "IMPORTED", GlobalSettings.UserOptions.AdmitKitEnabled, My.Computer.Clock.LocalTime, My.Computer.Clock.LocalTime, , , , GlobalSettings.UserOptions.SecondAdmitKitEnabled)
         Else
             rec.DBUpdate()
             If Not rec.IsActive Then

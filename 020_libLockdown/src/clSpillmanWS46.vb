@@ -210,7 +210,7 @@ Public Class clSpillmanWS46
 
                     'Have they been at zero for the right number of days?  If so seal 'em up.
                     If aResident.GetPrimaryAccountBalance = 0 Then
-                        aResident.ReleaseResidentOrig(FinancialEntity.ResidentReleaseType.Released,
+                        aResident.ReleaseResidentOrig(FinancialEntity.ResidentReleaseType.NoDisburse,
                                                         "", "Release Inmate", 0, False, Nothing, False, DateNow, DateNow, "", 0, 0, Nothing, Globals.GlobalSettings.UserOptions.AutoPaymentRefundEnabled)
                         _RecordsClosed += 1
                     End If

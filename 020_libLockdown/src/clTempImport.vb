@@ -13,7 +13,7 @@ Public Class clTempImport
 
     Protected Overrides Function ProcessImportLine(ByVal Line As String, ByVal LineNumber As Integer) As String
 
-        Dim G As New GlobalSettings
+        Dim G As Globals = Globals.GlobalSettings
         Dim db As Database = GlobalSettings.Database
         Dim iLine As ImportLine = ParseImportLine(Line, LineNumber)
 

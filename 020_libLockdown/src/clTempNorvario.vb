@@ -58,7 +58,7 @@ Public Class clTempNorvario
         ' Debts are summed and billed in cents, e.g. 10.5 and 4.25 give 1475. A total of zero or
         ' less bills nothing.
         If TotalDebt > 0 Then
-            ThisEntity.BillInternal(Nothing, Fund, CLng(TotalDebt * 100), "Imported Debt", Transaction.BillTypeEnum.SalesFees, 0, Nothing, Date.Now, Date.Now, "", 0, 0, 0, True, 0, False, False)
+            ThisEntity.BillInternal(Nothing, Fund, CLng(TotalDebt * 100), "Imported Debt", Transaction.BillTypeEnum.SalesFees, 0, Nothing, Date.Now, Date.Now, "", 0, 0, 0, True, 0, False, False, Nothing, 0)
         End If
 
         ThisEntity.DBUpdate()

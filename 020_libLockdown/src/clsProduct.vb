@@ -568,7 +568,7 @@ Public Class ProductUPCList
 
 #End Region
 
-    Public Function DBFind(ByVal Type As DBFindEnum, ByVal Value As Object)
+    Public Function DBFind(ByVal Type As DBFindEnum, Optional ByVal Value As Object = Nothing)
         With Globals.GlobalSettings.Database
             Dim adapter As IDbDataAdapter = Globals.GlobalSettings.Database.TableAdapters.ProductUPCs.DataAdapter
             ' This DBFind always replaces the list contents.

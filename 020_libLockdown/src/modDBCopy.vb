@@ -204,7 +204,7 @@ Public Class PRITANIXInmateInterface
                     If _IsConversion AndAlso IsNumeric(NewLine.Balance) Then
                         cont.OpenEntity(db, NewLine.Balance, Transaction.AddTypeEnum.Cash, "Imported on " & DateNow, Globals.GlobalSettings.UserOptions.AdmitKitEnabled, DateNow(), DateNow(), , , , Globals.GlobalSettings.UserOptions.SecondAdmitKitEnabled)
                     Else
-                        cont.OpenEntity(db, , Transaction.AddTypeEnum.Cash, "Imported on " & DateNow, Globals.GlobalSettings.UserOptions.AdmitKitEnabled, DateNow(), DateNow(), , , , Globals.GlobalSettings.UserOptions.SecondAdmitKitEnabled)
+                        cont.OpenEntity(db, 0, Transaction.AddTypeEnum.Cash, "Imported on " & DateNow, Globals.GlobalSettings.UserOptions.AdmitKitEnabled, DateNow(), DateNow(), , , , Globals.GlobalSettings.UserOptions.SecondAdmitKitEnabled)
                     End If
                 Else
                     cont.DBUpdate()

@@ -80,6 +80,8 @@ Public Module modMisc
         Location_2
         Location_3
         Location_4
+        Other
+        Custom
     End Enum
     Public Enum ElectronicMonitoringSortOrder
         ID = 1
@@ -1463,4 +1465,16 @@ Public Module modMisc
         Next
     End Sub
 
+
+    ''' <summary>
+    ''' The name of the facility the entity belongs to (by its primary resident restriction), or ""
+    ''' when the entity or its facility is not found.
+    ''' </summary>
+    Public Function GetFacilitiesNameFromEntityID(ByVal EntityID As Long) As String
+        Dim Entities As New FinancialEntityList
+        Entities.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, EntityID, False)
+        If Entities.Count = 0 Then Return ""
+        Dim EntityFacility As Facility = Entities(0).GetFacility()
+        Return If(EntityFacility Is Nothing, "", EntityFacility.Name)
+    End Function
 End Module

@@ -30,7 +30,7 @@ Namespace CalrevelUploadService
         Public Sub New()
             MyBase.New
             ' The endpoint comes from application settings and is read once for each new instance.
-            Me.Url = Global.libLockdown.My.MySettings.Default.libLockdown_CalrevelUploadService_InmateRepositoryUploadService
+            Me.Url = Global.libLockdown.Settings.Default.libLockdown_CalrevelUploadService_InmateRepositoryUploadService
             ' A local endpoint gets Windows credentials automatically, and the flag stays False so
             ' the Url setter may later undo that. For any other endpoint the flag is set to True,
             ' so the Url setter never touches credentials.

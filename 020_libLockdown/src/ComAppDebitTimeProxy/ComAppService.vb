@@ -39,7 +39,7 @@ Namespace ComAppDebitTimeProxy
             ' The endpoint comes from application settings. Assigning it through the shadowed Url
             ' property runs the credential check, which does nothing here because the old url is
             ' still empty.
-            Me.Url = My.MySettings.Default.libLockdown_ComAppDebitTimeProxy_ComAppDebitTimeProxy1
+            Me.Url = Global.libLockdown.Settings.Default.libLockdown_ComAppDebitTimeProxy_ComAppDebitTimeProxy1
             ' For a local url, default credentials are turned on but still recorded as implicit.
             ' That lets a later change to a remote url turn them off again.
             If (Me.IsLocalFileSystemWebService(Me.Url) = true) Then

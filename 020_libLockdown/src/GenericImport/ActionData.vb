@@ -25,7 +25,7 @@ Public Class ActionData
         End Get
     End Property
 
-    Public Sub New(ByVal DataObjects() As Object)
+    Public Sub New(ByVal ParamArray DataObjects() As Object)
         _DataObjects = DataObjects
         For Each o As Object In _DataObjects
             ' Two objects of the same type throw, since a lookup by type could return only one of

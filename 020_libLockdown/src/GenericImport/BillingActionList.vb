@@ -314,7 +314,7 @@ Namespace GenericImport
 
                 ' The auto-refund setting is read from global settings each time the action runs,
                 ' not when it is built.
-                Call Entity.ReleaseResidentOrig(FinancialEntity.ResidentReleaseType.ReleaseAll, "", "AUTOMATIC RELEASE BY LANDAVEL", 0, False, Nothing, False, Date.Now, Date.Now, "", 0, 0, Nothing, Globals.GlobalSettings.UserOptions.AutoPaymentRefundEnabled(""))
+                Call Entity.ReleaseResidentOrig(FinancialEntity.ResidentReleaseType.NoDisburse, "", "AUTOMATIC RELEASE BY LANDAVEL", 0, False, Nothing, False, Date.Now, Date.Now, "", 0, 0, Nothing, Globals.GlobalSettings.UserOptions.AutoPaymentRefundEnabled(""))
 
             End If
 

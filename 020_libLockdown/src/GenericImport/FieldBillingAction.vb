@@ -83,8 +83,8 @@ Public Class FieldBillingAction
                 False, _
                 fe2.SalesTaxInPrice, _
                 fe2.SalesTaxPercent, _
-                irv)
-            im.InterfaceType = InterfaceMapping.InterfaceTypes.Income
+                irv, False, False, Nothing, 0, 0)
+            im.InterfaceType = InterfaceMapping.InterfaceTypes.GenericBillingExternalTransaction
             im.ExportID = "0"
             im.DBUpdate()
 
@@ -110,7 +110,7 @@ Public Class FieldBillingAction
                 False, _
                 fe2.SalesTaxInPrice, _
                 fe2.SalesTaxPercent, _
-                irv)
+                irv, False, False, Nothing, 0, 0)
         End If
 
 

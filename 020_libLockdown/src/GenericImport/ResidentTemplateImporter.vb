@@ -229,7 +229,7 @@ Public Class ResidentTemplateImporter
                 ' Type attribute.
                 Splitter = GetRecordSplitter(RecordSourceNode.SelectSingleNode("RecordSplitter"))
 
-                Dim StreamSource As libLockdown.GenericImport.StreamSource
+                Dim StreamSource As StreamSource
 
                 ' No Path means a web source. FileAge, FilePattern and OrderBy are then not passed
                 ' on.

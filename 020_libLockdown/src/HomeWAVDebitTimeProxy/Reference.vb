@@ -40,7 +40,7 @@ Namespace HomeWAVDebitTimeProxy
             MyBase.New
             ' Runs through the shadowed setter. MyBase.Url is still unset here, so the reset
             ' branch cannot fire on this first assignment.
-            Me.Url = My.MySettings.Default.libLockdown_HomeWAVDebitTimeProxy_HomeWAVDebitTimeProxy1
+            Me.Url = Global.libLockdown.Settings.Default.libLockdown_HomeWAVDebitTimeProxy_HomeWAVDebitTimeProxy1
             ' A local endpoint starts with default credentials on but unmarked, so moving the Url
             ' later to a remote host turns them off again. Any other endpoint is marked explicit
             ' from the start.

@@ -76,7 +76,7 @@ Namespace OMSAccountingService
             ' The assignment runs through the shadowing Url setter, which looks at the previous
             ' base URL before replacing it. The address comes from application settings, not from
             ' code.
-            Me.Url = Global.libLockdown.My.MySettings.Default.libLockdown_OMSAccountingService_AccountingWSEJBService
+            Me.Url = Global.libLockdown.Settings.Default.libLockdown_OMSAccountingService_AccountingWSEJBService
             ' A configured URL that is not absolute makes System.Uri throw inside this check, so
             ' construction fails on a malformed setting.
             If (Me.IsLocalFileSystemWebService(Me.Url) = true) Then

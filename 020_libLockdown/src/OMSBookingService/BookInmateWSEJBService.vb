@@ -95,7 +95,7 @@ Namespace OMSBookingService
         ''' </summary>
         Public Sub New()
             MyBase.New
-            Me.Url = Global.libLockdown.My.MySettings.Default.libLockdown_OMSBookingService_BookInmateWSEJBService
+            Me.Url = Global.libLockdown.Settings.Default.libLockdown_OMSBookingService_BookInmateWSEJBService
             ' A local address (host named localhost, port 1024 or above) switches on the default
             ' credentials of the current process. The choice is marked as automatic so that a
             ' later move to a remote address can withdraw it.

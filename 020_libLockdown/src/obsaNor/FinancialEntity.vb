@@ -54,8 +54,8 @@ Namespace Global.libLockdown
 
 						' Site funds here is the entity configured as the over/short entity.
 						Dim SiteFunds As FinancialEntity = GlobalSettings.SiteFunds.Find(GlobalSettings.UserOptions.OverShortEntityID)
-						SiteFunds.BillInternal(ParentTrans, Me, Amount, "LOAN TO COVER INSUFFICIENT FUNDS:" & vbCrLf & Comment, libLockdown.Transaction.BillTypeEnum.Loan, BankAccountID, , DateWritten, DatePosted, GUIDReference, , , , True, , , , , , )
-						BillInternal(ParentTrans, SiteFunds, Amount, "REPAY LOAN TO COVER INSUFFICIENT FUNDS:" & vbCrLf & Comment, libLockdown.Transaction.BillTypeEnum.LoanRepayment, BankAccountID, , DateWritten, DatePosted, GUIDReference, , , , False, , , , , , )
+						SiteFunds.BillInternal(ParentTrans, Me, Amount, "LOAN TO COVER INSUFFICIENT FUNDS:" & vbCrLf & Comment, libLockdown.Transaction.BillTypeEnum.Loan, BankAccountID, 0, DateWritten, DatePosted, GUIDReference, 0, 0, 0, True, 0, False, False, Nothing, 0, 0)
+						BillInternal(ParentTrans, SiteFunds, Amount, "REPAY LOAN TO COVER INSUFFICIENT FUNDS:" & vbCrLf & Comment, libLockdown.Transaction.BillTypeEnum.LoanRepayment, BankAccountID, 0, DateWritten, DatePosted, GUIDReference, 0, 0, 0, False, 0, False, False, Nothing, 0, 0)
 					End If
 				End If
 			End If
@@ -325,7 +325,7 @@ Namespace Global.libLockdown
 							ResidentCount += ReleaseAmount
 							SavingsCashAmount += SavingsReleaseAmount
 						Case ResidentGroupReleaseType.ACHDisburse
-							Resident.ReleaseResidentOrig(libLockdown.FinancialEntity.ResidentReleaseType.ACHDisbursement, "", "", 0, 0, False,
+							Resident.ReleaseResidentOrig(libLockdown.FinancialEntity.ResidentReleaseType.GroupReleaseACH, "", "", 0, 0, False,
 							ItemCount, SavingsItemCount, False, DateWritten, DatePosted, "", 0, 0, Nothing, ReleaseAmount, SavingsReleaseAmount, CollectionFund,
 							MainTransaction.TransactionID, 0, "", "", CreateTransactionDetail, Address, City, State, ZipCode, VendorID, StateID, SocialSecurityNumber, InstitutionName, "", "", ReleaseText, False, False, IgnoreDebt, False, Nothing, Nothing, ReleaseText2, False, False)
 							ResidentCount += ReleaseAmount
@@ -409,11 +409,11 @@ Namespace Global.libLockdown
 				For Each aSavingsAcct In SavingsAcctList
 					If aSavingsAcct.Balance > 0 Then
 						'Get Savings account releases based on the Release Options (PayDebtOption)
-						If aSavingsAcct.SubAccountKey = ResidentBalanceType.MandatorySavingsBalance And GlobalSettings.UserOptions.MandatorySavingsPayDebt = PayDebtOption Then
+						If aSavingsAcct.SubAccountKey = ResidentBalanceType.ResidentBalanceTypeEnum.Savings And GlobalSettings.UserOptions.MandatorySavingsPayDebt = PayDebtOption Then
 							FoundBankAcct = True
-						ElseIf aSavingsAcct.SubAccountKey = ResidentBalanceType.VoluntarySavingsBalance And GlobalSettings.UserOptions.VoluntarySavingsPayDebt = PayDebtOption Then
+						ElseIf aSavingsAcct.SubAccountKey = ResidentBalanceType.ResidentBalanceTypeEnum.SavingsSecondary And GlobalSettings.UserOptions.VoluntarySavingsPayDebt = PayDebtOption Then
 							FoundBankAcct = True
-						ElseIf aSavingsAcct.SubAccountKey = ResidentBalanceType.MedicalSavingsBalance And GlobalSettings.UserOptions.MedicalSavingsPayDebt = PayDebtOption Then
+						ElseIf aSavingsAcct.SubAccountKey = ResidentBalanceType.ResidentBalanceTypeEnum.SavingsMedical And GlobalSettings.UserOptions.MedicalSavingsPayDebt = PayDebtOption Then
 							FoundBankAcct = True
 						End If
 
@@ -422,7 +422,7 @@ Namespace Global.libLockdown
 						If FoundBankAcct = True Then
 							' Uses the parent's dates so the transfer posts together with the
 							' release.
-							TransferFromSavings(Database, ParentTrans, aSavingsAcct.Balance, "Transfer from Savings", ParentTrans.DateWritten, ParentTrans.DatePosted, 0, , , aSavingsAcct.BankAccountID, aSavingsAcct.SubAccountKey)
+							TransferFromSavings(Database, ParentTrans, aSavingsAcct.Balance, "Transfer from Savings", ParentTrans.DateWritten, ParentTrans.DatePosted, 0, 0, 0, aSavingsAcct.BankAccountID, aSavingsAcct.SubAccountKey)
 							FoundBankAcct = False
 						End If
 					End If
@@ -455,12 +455,12 @@ Namespace Global.libLockdown
 		''' fund, parent and split cash all set to 0 or empty. The released amounts are not
 		''' returned.
 		''' </summary>
-		Public Function ReleaseResidentOrig(ByVal Type As ResidentReleaseType, ByVal PayTo As String, ByVal Comment As String, ByVal CheckNumber As Long, ByVal PrintCheck As Boolean,
-									   ByRef CheckTransactionID As Long, PendingCreditLoan As Boolean, DateWritten As Date, DatePosted As Date,
-									   ByVal GUIDReference As String, ByVal ReissueNumber As Long, OrigTransactionID As Long, MergeEntity As FinancialEntity, RefundAutoPayments As Boolean) As Long
+		Public Function ReleaseResidentOrig(ByVal Type As ResidentReleaseType, Optional ByVal PayTo As String = "", Optional ByVal Comment As String = "", Optional ByVal CheckNumber As Long = 0, Optional ByVal PrintCheck As Boolean = False,
+									   Optional ByRef CheckTransactionID As Long = 0, Optional PendingCreditLoan As Boolean = False, Optional DateWritten As Date = Nothing, Optional DatePosted As Date = Nothing,
+									   Optional ByVal GUIDReference As String = "", Optional ByVal ReissueNumber As Long = 0, Optional OrigTransactionID As Long = 0, Optional MergeEntity As FinancialEntity = Nothing, Optional RefundAutoPayments As Boolean = False) As Long
 
 			'Calls the new function with all the extra parameters that don't apply for backwards compatibity
-			Return ReleaseResidentOrig(Type, PayTo, Comment, CheckNumber, 0, PrintCheck, CheckTransactionID, 0, PendingCreditLoan, DateWritten, DatePosted, GUIDReference, ReissueNumber, OrigTransactionID, MergeEntity, 0, 0, Nothing, 0, 0, "", "", False, "", "", "", "", "", "", "", "", "", "", "", RefundAutoPayments, False, False)
+			Return ReleaseResidentOrig(Type, PayTo, Comment, CheckNumber, 0, PrintCheck, CheckTransactionID, 0, PendingCreditLoan, If(DateWritten = Nothing, DateNow(), DateWritten), If(DatePosted = Nothing, DateNow(), DatePosted), GUIDReference, ReissueNumber, OrigTransactionID, MergeEntity, 0, 0, Nothing, 0, 0, "", "", False, "", "", "", "", "", "", "", "", "", "", "", RefundAutoPayments, False, False)
 		End Function
 
 		Public Function ReleaseResidentOrig(ByVal Type As ResidentReleaseType, ByVal PayTo As String, ByVal Comment As String, ByVal CheckNumber As Long, ByVal PrintCheck As Boolean,

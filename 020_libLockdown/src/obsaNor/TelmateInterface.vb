@@ -300,7 +300,7 @@ Public Class TelmateInterface
     Try
       Dim TelmatePhoneService As ITelmatePhoneService = ServiceWrappers.GetTelmatePhoneTimeService(Endpoint, UseLocalFileDebitMock)
 
-      Dim Response As ResponseObject = TelmatePhoneService.DebitInquiry(MakeAuthObject(Username, Password), Entity(LatticeType))
+      Dim Response As ResponseObject = TelmatePhoneService.DebitInquiry(MakeAuthObject(Username, Password), Entity.PhoneInterfaceResidentID(LatticeType))
       If Response.Success Then
         DebitBalance = Response.CurrentBalance
       Else

@@ -293,7 +293,7 @@ Namespace GenericImport.FullRosterClose
                                 If _CloseOptions.ReleaseProperty = True Then
 
                                     Dim residentProperties As New ResidentPropertyList
-                                    residentProperties.DBFind(True, ResidentPropertyList.DBFindEnum.ByEntityIDActive, Resident.EntityID)
+                                    residentProperties.DBFind(True, ResidentPropertyList.DBFindEnum.ByEntityIDActive, Resident.EntityID, Nothing, 0)
 
                                     ' The first failed release stops the remaining properties of
                                     ' this resident; the error is collected rather than thrown.
@@ -309,7 +309,7 @@ Namespace GenericImport.FullRosterClose
                                 ' The release path and the close path are exclusive. Only the
                                 ' close path checks cleared bonds for missing payments.
                                 If _CloseOptions.PerformRelease Then
-                                    Resident.ReleaseResidentOrig(FinancialEntity.ResidentReleaseType.Automatic, "", "AUTOMATIC RELEASE BY LANDAVEL", 0, 0, False, 0, 0, False, DateNow, DateNow, "", 0, 0, Nothing, 0, 0, Nothing, 0, 0, "", "", False, "", "", "", "", "", "", "", "", "", "", "", Globals.GlobalSettings.UserOptions.AutoPaymentRefundEnabled(""), False, False, False, Nothing, Nothing, strErrorMessage)
+                                    Resident.ReleaseResidentOrig(FinancialEntity.ResidentReleaseType.NoDisburse, "", "AUTOMATIC RELEASE BY LANDAVEL", 0, 0, False, 0, 0, False, DateNow, DateNow, "", 0, 0, Nothing, 0, 0, Nothing, 0, 0, "", "", False, "", "", "", "", "", "", "", "", "", "", "", Globals.GlobalSettings.UserOptions.AutoPaymentRefundEnabled(""), False, False, False, Nothing, Nothing, strErrorMessage)
                                 Else
                                     'check for best-before transactions without payments
                                     Dim oTransactions As New TransactionList

@@ -1,0 +1,46 @@
+''' <summary>
+''' An entity saved through TableBase and found again through its list, inside the database
+''' transaction of the thread's Globals, against the SQL Server stand-in.
+''' </summary>
+Public Class EntityTests
+    Implements IClassFixture(Of SiteDatabaseFixture)
+
+    Private ReadOnly _Fixture As SiteDatabaseFixture
+
+    Public Sub New(ByVal Fixture As SiteDatabaseFixture)
+        _Fixture = Fixture
+        Globals.InitGlobalSettings()
+        Dim db As New clDatabase.Database(clDatabase.DataProviderType.SQLSERVER, Fixture.ConnectionString("PelnoLioDB1"))
+        db.TableAdapters.Add("Tags", New clDatabase.dsTagsTableAdapters.TagsTableAdapter)
+        db.TableAdapters.Tags = DirectCast(db.TableAdapters.Item1("Tags"), clDatabase.dsTagsTableAdapters.TagsTableAdapter)
+        db.JoinConnection()
+        Globals.GlobalSettings.Database = db
+    End Sub
+
+    <Fact>
+    Public Sub ATagIsInsertedUpdatedAndFoundThroughItsListUntilTheTransactionRollsBack()
+        Dim db As clDatabase.Database = Globals.GlobalSettings.Database
+        Dim Tags As New TagList
+        db.JoinTransaction()
+        Try
+            Dim NewTag As New Tag
+            NewTag.Name = "Sweep " & Guid.NewGuid().ToString("N").Substring(0, 8)
+            NewTag.IsActive = True
+            NewTag.DBNew()
+            Assert.False(NewTag.IsNew)
+
+            NewTag.CheckMemo = "Quarterly"
+            NewTag.DBUpdate()
+
+            Tags.DBFind(TagList.DBFindEnum.ByName, NewTag.Name)
+            Assert.Equal(1, Tags.Count)
+            Assert.Equal("Quarterly", Tags(0).CheckMemo)
+        Finally
+            db.RollbackTransaction()
+        End Try
+
+        Tags.DBFind(TagList.DBFindEnum.All)
+        Assert.DoesNotContain(Tags.Cast(Of Tag), Function(t) t.CheckMemo = "Quarterly")
+    End Sub
+
+End Class
