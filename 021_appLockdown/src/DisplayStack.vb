@@ -268,16 +268,6 @@ Public Class DisplayStack
         End If
     End Sub
 
-    ''' <summary>
-    ''' A screen whose control is not (yet) part of the program is found by name, so the rest of
-    ''' the screens work without it.
-    ''' </summary>
-    Private Function CreateByName(ByVal ControlName As String) As Control
-        Dim t As Type = GetType(DisplayStack).Assembly.GetType(GetType(DisplayStack).Namespace & "." & ControlName)
-        If t Is Nothing Then Throw New NotSupportedException("The screen " & ControlName & " is not available.")
-        Return CType(Activator.CreateInstance(t), Control)
-    End Function
-
     Private Function CreateScreen(ByVal Screen As DisplayScreenEnum) As Control
         Select Case Screen
             Case DisplayScreenEnum.AllFundsSummary : Return New ucAllFundsSummary
@@ -314,7 +304,7 @@ Public Class DisplayStack
             Case DisplayScreenEnum.InventoryAdjustments : Return New ucINVAdjustments
             Case DisplayScreenEnum.InventoryCustomerPeriodPrinting : Return New ucINVCustomerPeriodPrinting
             Case DisplayScreenEnum.InventoryLocations : Return New ucINVInventories
-            Case DisplayScreenEnum.InventoryPrinting : Return CreateByName("ucINVPrinting")
+            Case DisplayScreenEnum.InventoryPrinting : Throw New NotSupportedException("The screen ucINVPrinting is not available.")
             Case DisplayScreenEnum.InventoryReorderPoints : Return New ucINVReorderPoints
             Case DisplayScreenEnum.InventorySalesPrinting : Return New ucINVSalesPrinting
             Case DisplayScreenEnum.InventoryTransactionReports : Return New ucINVTransactionReports
