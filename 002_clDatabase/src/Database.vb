@@ -637,6 +637,14 @@ Public Class Database
         DBSelectQuery(ClearRecords, ds, da, ParamName, ParamValue, WhereTest, -1)
     End Sub
 
+    Public Sub DBSelectQuery(ByVal ClearRecords As Boolean, ByVal ds As DataSet, ByVal da As IDbDataAdapter, ByVal ParamName As String, ByVal ParamValue As Object)
+        DBSelectQuery(ClearRecords, ds, DirectCast(da, SqlClient.SqlDataAdapter), ParamName, ParamValue, SearchParameter.ParamTestEnum.Equal)
+    End Sub
+
+    Public Sub DBSelectQuery(ByVal ClearRecords As Boolean, ByVal ds As DataSet, ByVal da As IDbDataAdapter, ByVal Top As Integer, ByVal Distinct As Boolean)
+        DBSelectQuery(ClearRecords, ds, DirectCast(da, SqlClient.SqlDataAdapter), Top, Distinct)
+    End Sub
+
     Private Function IsJoinCriteriaPresent() As Boolean
         Dim bResult As Boolean = False
 
