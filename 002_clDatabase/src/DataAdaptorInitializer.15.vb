@@ -108,7 +108,7 @@ Partial Public Class DataAdaptorInitializer
         "ency, EntityVersion, InitCollectAvgDays, AvgBalancePayrollCollection, AutoTransWr" & _
         "iteOffDebt, GUIDRef, ReleaseDisposition, PhoneOrderID, AllowMedSavingsBillCollect" & _
         ", OPUSID, CollectOnlyWhileClosed, AllowNegativeCashDisbursements, OldDebtWriteOff" & _
-        "Enabled, Tax2CollectionFundID, Tax3CollectionFundID, Tax4CollectionFundID, IsJMSA" & _
+        "Enabled, Tax2CollectionFundID, Tax3CollectionFundID, Tax4CollectionFundID, IsLANDAVELA" & _
         "ctive, WriteOffReleaseDebt, AssignedUserID, Jurisdiction, EMType, District, Billi" & _
         "ngCode, CollectInitialPercentBill, CollectOnRelease, CollectionAmountThreshold FR" & _
         "OM Entities"

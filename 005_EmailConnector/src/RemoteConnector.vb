@@ -163,7 +163,7 @@ Public Class RemoteConnector
                         objInitDatabase.InitializeSite(site, Update.ProcessTypes.PhoneConnector)
                     End If
 
-                    If Not objInitDatabase.LoginUser(site, Globals.GlobalSettings.StationConfig.ServiceUserName, "<SERVICE_USER_PASSWORD>") Then
+                    If Not objInitDatabase.LoginUser(site, Globals.GlobalSettings.StationConfig.ServiceUserName, "<service-user-password>") Then
                         EventLogEntry("Lockdown Login Failure", EventLogType.Error)
                         Return False
                     End If

@@ -255,7 +255,7 @@ Partial Public Class RequestFiller
 
                     Dim iTD As New InterfaceTransactionDetail
                     
-                    iTD.InterfaceCode = InterfaceTransactionDetail.InterfaceCodes.Edovo
+                    iTD.InterfaceCode = InterfaceTransactionDetail.InterfaceCodes.EdovoDebitInterface
                     iTD.TransactionID = CInt(transactionIDs(i))
                     iTD.InterfaceTransactionID = Guid.NewGuid().ToString("D")
                     iTD.DBNew()
@@ -363,7 +363,7 @@ Partial Public Class RequestFiller
     Private Function ProcessGetATMTransactionProcessing(ByVal sTokens() As String) As Boolean
         Dim fe As FinancialEntity = FindEntity(sTokens(4))
         Dim processingKTList As New KioskTransactionList()
-        processingKTList.DBFind(True, KioskTransactionList.DBFindEnum.ProcessingByEntityID, fe.EntityID)
+        processingKTList.DBFind(True, KioskTransactionList.DBFindEnum.AllUnpostedByEntityID, fe.EntityID)
 
         Return processingKTList.Count > 0
     End Function
@@ -450,7 +450,7 @@ Partial Public Class RequestFiller
                         For Each sGuid In guids
                             Dim txnLst As New TransactionList()
                             ' Dashes are stripped from each GUID before the lookup.
-                            txnLst.DBFind(True, TransactionList.DBFindEnum.BondUnreversedTransactionByGuid, sGuid.Replace("-", ""))
+                            txnLst.DBFind(True, TransactionList.DBFindEnum.BondsByGuid, sGuid.Replace("-", ""))
                             If txnLst IsNot Nothing Then
                                 For Each txn In txnLst
                                     ' Only bond transactions whose primary entity is the
@@ -577,7 +577,7 @@ Partial Public Class RequestFiller
         Dim ctRequestDate As New Date
 
         Dim cashDrawerList As New CashDrawerList()
-        cashDrawerList.DBFind(CashDrawerList.DBFindEnum.SerialNumber, sTokens(4))
+        cashDrawerList.DBFind(CashDrawerList.DBFindEnum.ByATMCode, sTokens(4))
 
         If cashDrawerList.Count > 0 Then
             ctRequestDate = Globals.GlobalSettings.UserOptions.CashdrawerCountRequest(CInt(cashDrawerList(0).CashDrawerID))
@@ -592,7 +592,7 @@ Partial Public Class RequestFiller
         Dim result As Boolean = False
 
         Dim cashDrawerList As New CashDrawerList()
-        cashDrawerList.DBFind(CashDrawerList.DBFindEnum.SerialNumber, sTokens(4))
+        cashDrawerList.DBFind(CashDrawerList.DBFindEnum.ByATMCode, sTokens(4))
 
         If cashDrawerList.Count > 0 Then
             Globals.GlobalSettings.UserOptions.SetCashDrawerCountRequest(CInt(cashDrawerList(0).CashDrawerID), CDate(sTokens(5)), CInt(sTokens(6)))
@@ -609,7 +609,7 @@ Partial Public Class RequestFiller
         Dim iCountResponse As Integer
 
         Dim cashDrawerList As New CashDrawerList()
-        cashDrawerList.DBFind(CashDrawerList.DBFindEnum.SerialNumber, sTokens(4))
+        cashDrawerList.DBFind(CashDrawerList.DBFindEnum.ByATMCode, sTokens(4))
 
         If cashDrawerList.Count > 0 Then
             iCountResponse = Globals.GlobalSettings.UserOptions.GetCashDrawerCountResponse(CInt(cashDrawerList(0).CashDrawerID))
@@ -624,7 +624,7 @@ Partial Public Class RequestFiller
         Dim result As Boolean = False
 
         Dim cashDrawerList As New CashDrawerList()
-        cashDrawerList.DBFind(CashDrawerList.DBFindEnum.SerialNumber, sTokens(4))
+        cashDrawerList.DBFind(CashDrawerList.DBFindEnum.ByATMCode, sTokens(4))
 
         If cashDrawerList.Count > 0 Then
             Globals.GlobalSettings.UserOptions.CashdrawerCountResponse(CInt(cashDrawerList(0).CashDrawerID)) = sTokens(5)

@@ -23,7 +23,7 @@ Partial Public Class RequestFiller
         Dim l_Data As String = sTokens(4)
         Dim l_DataArray() As String = l_Data.Split(","c)
 
-        l_PendingCashLoads.DBFind(PendingCashLoadList.DBFindEnum.ItemGuid, l_DataArray(18))
+        l_PendingCashLoads.DBFind(PendingCashLoadList.DBFindEnum.UnprocessedByItemGuid, l_DataArray(18))
 
         Try
 
@@ -385,7 +385,7 @@ Partial Public Class RequestFiller
 
                                 'open a new interface to the DB
                                 rewriteinterface.EntityID = CInt(l_Resident.EntityID)
-                                rewriteinterface.Type = FinancialInterface.FinancialInterfaceTypes.PIN
+                                rewriteinterface.Type = FinancialInterface.FinancialInterfaceTypes.GTLVACIUpdatePin
                                 rewriteinterface.DBNew()
                         End Select
 
@@ -438,7 +438,7 @@ Partial Public Class RequestFiller
                 Try
                     Dim Response As GTLVACIPhoneTime.GetInmateInfoResponse = GTLVACIPhoneTime.GetInmateInfo(l_ResidentList(0))
 
-                    If Response.GetInmateInfoResult = GTLVACIPhoneTime.SymeriaDebitErrorResult.Success Then
+                    If Response.GetInmateInfoResult = GTLVACIPhoneTime.GTLVACICompletionCodes.Success Then
                         'check the pin on the phone with the pin on the inmate account
 
                         Dim l_PinSubstring As String = Response.Pin.Substring(Response.Pin.Length - 4)
@@ -452,7 +452,7 @@ Partial Public Class RequestFiller
 
                                 'open a new interface to the DB
                                 rewriteinterface.EntityID = CInt(l_ResidentList(0).EntityID)
-                                rewriteinterface.Type = FinancialInterface.FinancialInterfaceTypes.PIN
+                                rewriteinterface.Type = FinancialInterface.FinancialInterfaceTypes.GTLVACIUpdatePin
                                 rewriteinterface.DBNew()
                         End Select
 
@@ -628,7 +628,7 @@ Partial Public Class RequestFiller
             l_Preorders.DBUpdate()
         Else
             l_ret = New SetQuantityResponse
-            l_ret.Type = SetQuantityResponse.SetQuantityResponseType.OtherError
+            l_ret.Type = SetQuantityResponse.SetQuantityResponseType.CommissaryBlocked
             l_ret.ErrorMessage = "Commissary modification is not allowed at this time."
         End If
 

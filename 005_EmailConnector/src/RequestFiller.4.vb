@@ -51,7 +51,7 @@ Partial Public Class RequestFiller
                 Dim ResidentOfacCheck As New OFACCheck(celld.FirstName, celld.LastName, DepositorDetails, celld.GUIDRef)
                 If ResidentOfacCheck.OFACCheckPassed Then
                     Dim ContactList As libLockdown.ContactList = New libLockdown.ContactList()
-                    ContactList.DBFind(4, celld.EntityID, 1)
+                    ContactList.DBFind(libLockdown.ContactList.DBFindEnum.ByEntityIDAndType, celld.EntityID, 1)
                     Dim ResidentAddress = GlobalSettings.UserOptions.IVRResidentCreditCardAddress("")
                     Dim ResidentZip As String = ""
 
@@ -218,7 +218,7 @@ Partial Public Class RequestFiller
 
         Dim products As New ProductList()
         products.DBFind(True, ProductList.DBFindEnum.All)
-        If resident.IsAllowed(FinancialEntity.RestrictableTasks.KioskTasks, Nothing, indigent) Then
+        If resident.IsAllowed(FinancialEntity.RestrictableTasks.WebOrders, Nothing, indigent) Then
             Dim resCheck As New RestrictionCheck(RestrictionCheck.RCheckTypeEnum.IsKiosk)
             Dim resCustPrices As ProductPriceList = GlobalSettings.GetCustomerPrices(0)
             resCheck.InvoiceDetails = New InvoiceDetailList
@@ -237,11 +237,11 @@ Partial Public Class RequestFiller
                     setQtyResponse = New SetQuantityResponse()
                     Dim CustomerPrice As ProductPrice = resCustPrices.Find(ProductPriceList.FindEnum.ByProductID, p.ProductID)
                     avail = resCheck.Check(p, CustomerPrice, 1, setQtyResponse, indigent)
-                    If (setQtyResponse.Type = SetQuantityResponse.SetQuantityResponseType.MaxPerDayReached _
-                        OrElse setQtyResponse.Type = SetQuantityResponse.SetQuantityResponseType.TotalOrdersCountExceedTotalOrdersMax _
-                        OrElse setQtyResponse.Type = SetQuantityResponse.SetQuantityResponseType.TotalOrdersPerDayExceedMax _
-                        OrElse setQtyResponse.Type = SetQuantityResponse.SetQuantityResponseType.MaxOnHandReached _
-                        OrElse setQtyResponse.Type = SetQuantityResponse.SetQuantityResponseType.TimeCheckFailed) _
+                    If (setQtyResponse.Type = SetQuantityResponse.SetQuantityResponseType.RestrictionLimit _
+                        OrElse setQtyResponse.Type = SetQuantityResponse.SetQuantityResponseType.RestrictionLimit _
+                        OrElse setQtyResponse.Type = SetQuantityResponse.SetQuantityResponseType.RestrictionLimit _
+                        OrElse setQtyResponse.Type = SetQuantityResponse.SetQuantityResponseType.RestrictionLimit _
+                        OrElse setQtyResponse.Type = SetQuantityResponse.SetQuantityResponseType.CommissaryBlocked) _
                         OrElse (setQtyResponse.Type = SetQuantityResponse.SetQuantityResponseType.OutOfStock) Then
 
                         sbResponse.Append(String.Format("{0},", p.OrderCode))
@@ -303,7 +303,7 @@ Partial Public Class RequestFiller
         EList.ActivateFilter(, "Name ASC")
 
         For Each receiver In EList
-            trans.ActivateFilter("PrimaryEntityID = " & tposter.EntityID & " AND SecEntityID = " & receiver.EntityID & " AND TransactionType = " & CLng(Transaction.TransactionType.PayDailyFee).ToString & " AND WriteAmount > ClrAmount AND IsVoided = 0")
+            trans.ActivateFilter("PrimaryEntityID = " & tposter.EntityID & " AND SecEntityID = " & receiver.EntityID & " AND TransactionType = " & CLng(Transaction.TransactionType.Bill).ToString & " AND WriteAmount > ClrAmount AND IsVoided = 0")
             debttotal = 0
             For Each tran As Transaction In trans
                 debttotal = debttotal + (tran.WriteAmount - tran.ClrAmount)
@@ -348,12 +348,12 @@ Partial Public Class RequestFiller
             For Each trant2 In trans2
                 display2 = String.Empty
                 Select Case trant2.Type
-                    Case Transaction.TransactionType.PayDailyFee
-                        If trant2.PrimaryEntityID <> ent2.EntityID And trant2.Type = Transaction.TransactionType.PayDailyFee And (trant2.BillType = Transaction.BillTypeEnum.Deposit Or trant2.BillType = Transaction.BillTypeEnum.ExternalOrderPayment) Then
+                    Case Transaction.TransactionType.Bill
+                        If trant2.PrimaryEntityID <> ent2.EntityID And trant2.Type = Transaction.TransactionType.Bill And (trant2.BillType = Transaction.BillTypeEnum.Deposit Or trant2.BillType = Transaction.BillTypeEnum.ExternalOrderPayment) Then
                             flag2 = False
-                        ElseIf OnlyBonds AndAlso trant2.Type = Transaction.TransactionType.PayDailyFee AndAlso trant2.BillType = Transaction.BillTypeEnum.BondPayback Then
+                        ElseIf OnlyBonds AndAlso trant2.Type = Transaction.TransactionType.Bill AndAlso trant2.BillType = Transaction.BillTypeEnum.BondPayback Then
                             flag2 = True
-                        ElseIf OnlyBonds AndAlso (trant2.Type <> Transaction.TransactionType.PayDailyFee OrElse trant2.Type = Transaction.TransactionType.PayDailyFee AndAlso trant2.BillType <> Transaction.BillTypeEnum.BondPayback) Then
+                        ElseIf OnlyBonds AndAlso (trant2.Type <> Transaction.TransactionType.Bill OrElse trant2.Type = Transaction.TransactionType.Bill AndAlso trant2.BillType <> Transaction.BillTypeEnum.BondPayback) Then
                             flag2 = False
                         ElseIf Not OnlyBonds Then
                             flag2 = True
@@ -373,7 +373,7 @@ Partial Public Class RequestFiller
                 If flag2 Then
                     trant2.DisplayTypeString(ent2, tlisttype)
 
-                    If trant2.Type = Transaction.TransactionType.PayDailyFee Then
+                    If trant2.Type = Transaction.TransactionType.Bill Then
                         Dim balance As String
                         If trant2.WriteAmount = trant2.ClrAmount Then
                             balance = " ;; " & "Paid off "
@@ -443,7 +443,7 @@ Partial Public Class RequestFiller
         JsonTrans.Append("[")
 
         If Not lLoadAll Then
-            trans2.DBFind(TransactionList.DBFindEnum.FindByNotVoidedAtThisLockdown, ent2.EntityID, 0, DateTime.Today.Subtract(TimeSpan.FromDays(30)), DateTime.Now)
+            trans2.DBFind(TransactionList.DBFindEnum.ByEntityID_ALL, ent2.EntityID, 0, DateTime.Today.Subtract(TimeSpan.FromDays(30)), DateTime.Now)
         Else
             trans2.DBFind(True, TransactionList.DBFindEnum.FindByParentTransactions, ent2.EntityID)
             trans2.DBFind(False, TransactionList.DBFindEnum.TransactionIDInList, trans2.BuildTransactionIDList())
@@ -459,8 +459,8 @@ Partial Public Class RequestFiller
                 End If
 
                 Select Case trant2.Type
-                    Case Transaction.TransactionType.PayDailyFee, Transaction.TransactionType.PayDailyFeeReversed, Transaction.TransactionType.LockdownPayment,
-                         Transaction.TransactionType.LockdownPaymentReversed, Transaction.TransactionType.ExternalOrderPayment, Transaction.TransactionType.ExternalOrderPaymentReversed
+                    Case Transaction.TransactionType.Bill, Transaction.TransactionType.BillVoid, Transaction.TransactionType.BillPayment,
+                         Transaction.TransactionType.BillPaymentVoid, Transaction.TransactionType.ExternalOrderPayment, Transaction.TransactionType.ExternalOrderPaymentReversed
                         flag2 = False
                     Case Transaction.TransactionType.ReverseCCRefund
                         flag2 = False
@@ -469,7 +469,7 @@ Partial Public Class RequestFiller
                 End Select
 
                 If lLoadAll Then
-                    If trant2.Type = Transaction.TransactionType.PayDailyFee OrElse trant2.Type = Transaction.TransactionType.PayDailyFeeReversed Then
+                    If trant2.Type = Transaction.TransactionType.Bill OrElse trant2.Type = Transaction.TransactionType.BillVoid Then
                         flag2 = True
                     End If
                 End If
@@ -495,7 +495,7 @@ Partial Public Class RequestFiller
 
         Dim bondsTotal As Integer
         Dim bondTransactions As New TransactionList
-        bondTransactions.DBFind(True, TransactionList.DBFindEnum.FindAllActiveByRecipientHolder, ent2.EntityID)
+        bondTransactions.DBFind(True, TransactionList.DBFindEnum.BondsActiveByEntityID, ent2.EntityID)
         bondTransactions.LoadDetailList()
 
         For Each bondTransaction As Transaction In bondTransactions

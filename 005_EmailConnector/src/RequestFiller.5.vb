@@ -62,10 +62,10 @@ Partial Public Class RequestFiller
                         ' The fee option picks which period sum is used, the one without the
                         ' Cysaria amount or the one with it. The window runs
                         ' DebitTimePeriodMaxLength days back from now.
-                        periodSum = TransactionList.DBSum(TransactionList.DBSumEnum.SumAfterTaxWoCysariaToPrimary, ent.EntityID,
+                        periodSum = TransactionList.DBSum(TransactionList.DBSumEnum.DebitTimeWithFee, ent.EntityID,
                                                            phoneCardFund.EntityID, Nothing, DateTime.Now.AddDays(-1 * Globals.GlobalSettings.UserOptions.DebitTimePeriodMaxLength), DateTime.Now)
                     Else
-                        periodSum = TransactionList.DBSum(TransactionList.DBSumEnum.SumAfterTaxWithCysariaToPrimary, ent.EntityID,
+                        periodSum = TransactionList.DBSum(TransactionList.DBSumEnum.DebitTimeNoFee, ent.EntityID,
                                                            phoneCardFund.EntityID, Nothing, DateTime.Now.AddDays(-1 * Globals.GlobalSettings.UserOptions.DebitTimePeriodMaxLength), DateTime.Now)
                     End If
                     ' Example: a period sum of 4200 plus 1000 ordered is 5200, which exceeds a
@@ -140,7 +140,7 @@ Partial Public Class RequestFiller
         If rfMain IsNot Nothing Then
             Dim restrictionList As New RestrictionList
 
-            restrictionList.DBFind(RestrictionList.DBFindEnum.FindByRestriction, rfMain.RestrictionID)
+            restrictionList.DBFind(RestrictionList.DBFindEnum.ByID, rfMain.RestrictionID)
 
             ' This assumes DBFind returned at least one restriction for the restriction ID. An
             ' empty list fails here, outside the Try.
@@ -213,7 +213,7 @@ Partial Public Class RequestFiller
                                                       phoneCardFund,
                                                       afterTaxAmt,
                                                       description,
-                                                      Transaction.BillTypeEnum.OrderPhoneTime,
+                                                      Transaction.BillTypeEnum.PhoneTimePurchase,
                                                       ent.PrimaryBankAccountID,
                                                       bankTransID,
                                                       DateTime.Now,
@@ -231,7 +231,7 @@ Partial Public Class RequestFiller
                                            phoneCardFund, _
                                            CLng(sTokens(5)), _
                                            description, _
-                                           Transaction.BillTypeEnum.OrderPhoneTime, _
+                                           Transaction.BillTypeEnum.PhoneTimePurchase, _
                                            ent.PrimaryBankAccountID, _
                                            bankTransID, _
                                            DateTime.Now, _
@@ -360,7 +360,7 @@ Partial Public Class RequestFiller
         If rfMain IsNot Nothing Then
             Dim restrictionList As New RestrictionList
 
-            restrictionList.DBFind(RestrictionList.DBFindEnum.FindByRestriction, rfMain.RestrictionID)
+            restrictionList.DBFind(RestrictionList.DBFindEnum.ByID, rfMain.RestrictionID)
 
             Dim restriction As Restriction = restrictionList(0)
             If restriction.IsActiveToday Then
@@ -376,7 +376,7 @@ Partial Public Class RequestFiller
             If sTokens.Length > 6 Then
                 uniqueRef = sTokens(6)
                 Dim transList As New TransactionList()
-                transList.DBFind(True, TransactionList.DBFindEnum.FindByUniqueReference, uniqueRef)
+                transList.DBFind(True, TransactionList.DBFindEnum.TransactionByReference, uniqueRef)
                 If transList.Count > 0 Then
                     uniqueRefFound = True
                     returnValue = "Duplicate"
@@ -401,7 +401,7 @@ Partial Public Class RequestFiller
                                            phoneCardFund, _
                                            CLng(sTokens(5)), _
                                            "Phone time ordered through the Phone System", _
-                                           Transaction.BillTypeEnum.OrderPhoneTime, _
+                                           Transaction.BillTypeEnum.PhoneTimePurchase, _
                                            ent.PrimaryBankAccountID, _
                                            bankTransID, _
                                            DateTime.Now, _
@@ -488,7 +488,7 @@ Partial Public Class RequestFiller
 
         'Find entity list for serialized ID
         Dim ents As New FinancialEntityList
-        ents.DBFind(True, FinancialEntityList.DBFindEnum.FindBySerializationID, sTokens(4))
+        ents.DBFind(True, FinancialEntityList.DBFindEnum.ByGUID, sTokens(4))
 
         If ents.Count = 0 Then
             Throw New Exception("Could not find resident with ID " & sTokens(4))
@@ -520,7 +520,7 @@ Partial Public Class RequestFiller
         Dim uniqueRefFound As Boolean = False
         If uniqueRef IsNot Nothing AndAlso uniqueRef.Length > 0 Then
             Dim transList As New TransactionList()
-            transList.DBFind(True, TransactionList.DBFindEnum.FindByUniqueReference, uniqueRef)
+            transList.DBFind(True, TransactionList.DBFindEnum.TransactionByReference, uniqueRef)
 
             If transList.Count > 0 Then
                 transId = transList(0).TransactionID
@@ -545,7 +545,7 @@ Partial Public Class RequestFiller
                                            emailFund,
                                            CLng(sTokens(5)),
                                            CStr(sTokens(6)),
-                                           Transaction.BillTypeEnum.Debit,
+                                           Transaction.BillTypeEnum.SalesFees,
                                            globals.GlobalSettings.CashDrawer.BankAccountID,
                                            0,
                                            Date.Now,
@@ -559,7 +559,7 @@ Partial Public Class RequestFiller
                     Dim finInt As New FinancialInterface()
                     finInt.TransactionID = transId
                     finInt.EntityID = CInt(ent.EntityID)
-                    finInt.Type = FinancialInterface.FinancialInterfaceTypes.EmailBill
+                    finInt.Type = FinancialInterface.FinancialInterfaceTypes.EmailBillConfirmation
                     finInt.DBNew()
                 Else
                     modMisc.EventLogEntry(Me.GetType, "Email Bill TransID was zero.  Not creating financial interface. Email ID is " & uniqueRef, EventLogType.Warning)

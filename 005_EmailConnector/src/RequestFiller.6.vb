@@ -24,7 +24,7 @@ Partial Public Class RequestFiller
         End If
         If GlobalSettings.UserOptions.BlockOrdering Then
             qty = New SetQuantityResponse
-            qty.Type = SetQuantityResponse.SetQuantityResponseType.OrderingBlocked
+            qty.Type = SetQuantityResponse.SetQuantityResponseType.CommissaryBlocked
             qty.ErrorMessage = "Ordering temporarily disabled."
         Else
             If (Not kioskProduct Is Nothing) Then
@@ -167,7 +167,7 @@ Partial Public Class RequestFiller
             Dim res As GTLVACIPhoneTime.GetInmateInfoResponse = _
                 GTLVACIPhoneTime.GetInmateInfo(resident)
 
-            If Not res Is Nothing Then
+            If Not IsNothing(res) Then
                 If res.GetInmateInfoResult = 0 Then
                     If res.SiteNumber = GlobalSettings.UserOptions.GTLVACIDebitInterfaceSiteNumber Then
                         result = True
@@ -311,7 +311,7 @@ Partial Public Class RequestFiller
                     Dim pendingTransaction As Transaction
                     pendingTransaction = existingTransactions.Item(0)
                     If pendingTransaction.ClrAmount <> sTokens(6) Then
-                        loadStatus = ISmartCard.LoadCardStatusEnum.InvalidInfo
+                        loadStatus = ISmartCard.LoadCardStatusEnum.GuidMisMatch
                         EventLogEntry(Me.GetType(), "ProcessLoadCard: The GUID passed from the pod kiosk does " & _
                             "not match the information on transaction# " & pendingTransaction.TransactionID.ToString, EventLogType.Error)
                     Else
@@ -319,11 +319,11 @@ Partial Public Class RequestFiller
                     End If
                 Else
                     'Create the outbound transaction.
-                    If loadStatus <> ISmartCard.LoadCardStatusEnum.NoCreditReleaseFails Then
+                    If loadStatus <> ISmartCard.LoadCardStatusEnum.NotAllowed Then
                         nTransactionID = CInt(SourceResident.BillInternal( _
                             Nothing, TargetResident, CLng(sTokens(6)), _
                             "Card funds loaded through the Pod Kiosks.", _
-                            Transaction.BillTypeEnum.LoadCard, GlobalSettings.CashDrawer.BankAccountID, _
+                            Transaction.BillTypeEnum.CardLoad, GlobalSettings.CashDrawer.BankAccountID, _
                             0, Date.Now(), Date.Now(), sTokens(7), 0, 0, 0, True, 0, True, False, 0, False, _
                             False, False, Nothing, "", False, Nothing, "", "", 0, 0, _
                             nNSFAmount, Nothing, "", 0, "", True))
@@ -340,8 +340,8 @@ Partial Public Class RequestFiller
                         loadStatus = ISmartCard.LoadCardStatusEnum.Success
                         EventLogEntry(Me.GetType(), "ProcessLoadCard: Card Load successful with GUID " & trans.GUIDReference(), EventLogType.Information)
                     Else
-                        If loadStatus <> ISmartCard.LoadCardStatusEnum.InvalidInfo Then
-                            loadStatus = ISmartCard.LoadCardStatusEnum.NoCredit
+                        If loadStatus <> ISmartCard.LoadCardStatusEnum.GuidMisMatch Then
+                            loadStatus = ISmartCard.LoadCardStatusEnum.Failure
                             EventLogEntry(Me.GetType(), "ProcessLoadCard: Could not find transaction for ID " & _
                                 nTransactionID.ToString, EventLogType.Error)
                         End If
@@ -354,7 +354,7 @@ Partial Public Class RequestFiller
                 EventLogEntry(Me.GetType(), "ProcessLoadCard: Resident " & SourceResident.DisplayNameID() & _
                     " does not have enough funds to cover the transaction.", EventLogType.Information)
             Catch ex As Exception
-                loadStatus = ISmartCard.LoadCardStatusEnum.NoCredit
+                loadStatus = ISmartCard.LoadCardStatusEnum.Failure
                 EventLogEntry(Me.GetType(), "ProcessLoadCard: " & ex.ToString, EventLogType.Error)
             End Try
         Else
@@ -396,7 +396,7 @@ Partial Public Class RequestFiller
                 If trans.SecEntityID <> SmartCardFund.EntityID Then
                     Throw New Exception("The transaction does not match up with our Smart Card fund.")
                 Else
-                    If trans.Type = Transaction.TransactionTypeEnum.DefaultCredit AndAlso trans.BillType = Transaction.BillTypeEnum.LoadCard Then
+                    If trans.Type = Transaction.TransactionType.Bill AndAlso trans.BillType = Transaction.BillTypeEnum.CardLoad Then
                         'Found the transaction, make sure it is bill type Load Card.
                         'Now find the detail record.
                         Dim details As New TransactionDetailList
@@ -506,7 +506,7 @@ Partial Public Class RequestFiller
                     Dim fi As New FinancialInterface
                     fi.TransactionID = transID
                     fi.EntityID = CInt(resident.EntityID)
-                    fi.Type = FinancialInterface.FinancialInterfaceTypes.GoldPass
+                    fi.Type = FinancialInterface.FinancialInterfaceTypes.GoldPassBillConfirmation
                     fi.DBNew()
                     result = GoldPassBillResultCodes.Success
                     Globals.GlobalSettings.Database.CommitTransaction()

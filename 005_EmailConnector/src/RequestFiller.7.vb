@@ -104,7 +104,7 @@ Partial Public Class RequestFiller
                             Dim fiCredit As New FinancialInterface
                             fiCredit.TransactionID = refundID
                             fiCredit.EntityID = cResident.EntityID
-                            fiCredit.Type = FinancialInterface.FinancialInterfaceTypes.GoldPass
+                            fiCredit.Type = FinancialInterface.FinancialInterfaceTypes.GoldPassRefundConfirmation
                             fiCredit.DBNew(Nothing)
                             resultCodes = GoldPassBillResultCodes.Success
                             Globals.GlobalSettings.Database.CommitTransaction()
@@ -167,7 +167,7 @@ Partial Public Class RequestFiller
         Dim ResidentsList As New FinancialEntityList
         Dim sb As New StringBuilder
         ResidentsList.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident)
-        AccountsList.DBFind(True, AccountList.DBFindEnum.FindMultipleOwners, ResidentsList.BuildEntityIDListString, CType(AccountList.AccountType.RESIDENT_SFP, AccountList.AccountType), False, Nothing)
+        AccountsList.DBFind(True, AccountList.DBFindEnum.AllByEntityListAndNumber, ResidentsList.BuildEntityIDListString, CType(AccountList.AccountType.LIAB_RESIDENT_BALANCES, AccountList.AccountType), False, Nothing)
         Dim AccountResident As FinancialEntity
         Dim discretionaryAmount As Integer = 0
 
@@ -282,7 +282,7 @@ Partial Public Class RequestFiller
                                             'setup interface transaction detail
                                             tmpInterface = New FinancialInterface
                                             tmpInterface.Guid = New Guid(sTokens(9))
-                                            tmpInterface.Type = FinancialInterface.FinancialInterfaceTypes.CalrevelRealTime
+                                            tmpInterface.Type = FinancialInterface.FinancialInterfaceTypes.CalrevelRealTimeConfirmation
                                             tmpInterface.DateCreated = DateNow()
                                             tmpInterface.IsComplete = False
                                             tmpInterface.TransactionID = billTransactionID
@@ -299,7 +299,7 @@ Partial Public Class RequestFiller
                                             ' the charge, and a later refund finds the charge
                                             ' through it.
                                             tmpInterfaceTran.InterfaceTransactionID = sTokens(10)
-                                            tmpInterfaceTran.InterfaceCode = InterfaceTransactionDetail.InterfaceCodes.CalrevelRealTime
+                                            tmpInterfaceTran.InterfaceCode = InterfaceTransactionDetail.InterfaceCodes.CalrevelRealTimeReferenceID
 
                                             'create interface tranaction detail
                                             tmpInterfaceTran.DBNew(Nothing)
@@ -324,7 +324,7 @@ Partial Public Class RequestFiller
                                         ' The original charge is located through the interface
                                         ' detail keyed by sTokens(10), and the credit is applied
                                         ' to the first matching transaction.
-                                        ifList.DBFind(True, InterfaceTransactionDetailList.DBFindEnum.FindByCalrevelTransactionID, sTokens(10), InterfaceTransactionDetail.InterfaceCodes.CalrevelRealTime)
+                                        ifList.DBFind(True, InterfaceTransactionDetailList.DBFindEnum.ByInterfaceTransIDAndCode, sTokens(10), InterfaceTransactionDetail.InterfaceCodes.CalrevelRealTimeReferenceID)
                                         transList.DBFind(True, TransactionList.DBFindEnum.TransactionIDInList, ifList.BuildTransIDList())
                                         Try
                                             With transList.Item(0)
@@ -349,7 +349,7 @@ Partial Public Class RequestFiller
                                             ' method writes no InterfaceTransactionDetail for
                                             ' them.
                                             tmpInterface.Guid = New Guid(sTokens(9))
-                                            tmpInterface.Type = FinancialInterface.FinancialInterfaceTypes.CalrevelRealTime
+                                            tmpInterface.Type = FinancialInterface.FinancialInterfaceTypes.CalrevelRealTimeConfirmation
                                             tmpInterface.DateCreated = DateNow()
                                             tmpInterface.IsComplete = False
                                             tmpInterface.TransactionID = billTransactionID
@@ -445,15 +445,15 @@ Partial Public Class RequestFiller
         Dim orderType As OrderTypeEnum = CType(CInt(sTokens(5)), OrderTypeEnum)
         Select Case orderType
             Case OrderTypeEnum.CollectCommissary
-                invoices.DBFind(InvoiceList.DBFindEnum.FindByPostingIDList, postings.BuildList(PostingList.ListTypeEnum.PostingID))
+                invoices.DBFind(InvoiceList.DBFindEnum.AllowancesByPostingIDList, postings.BuildList(PostingList.ListTypeEnum.PostingID))
             Case OrderTypeEnum.CollectCommissaryPack
-                invoices.DBFind(InvoiceList.DBFindEnum.FindAllFamilyChild, postings.BuildList(PostingList.ListTypeEnum.PostingID))
+                invoices.DBFind(InvoiceList.DBFindEnum.WebOrdersByPostingIDList, postings.BuildList(PostingList.ListTypeEnum.PostingID))
             Case OrderTypeEnum.CollectCommissaryCredit
-                invoices.DBFind(InvoiceList.DBFindEnum.FindValidCredits, postings.BuildList(PostingList.ListTypeEnum.PostingID))
+                invoices.DBFind(InvoiceList.DBFindEnum.AllowanceAndWebPackCreditsByPostingIDList, postings.BuildList(PostingList.ListTypeEnum.PostingID))
         End Select
 
         Dim invoicedetails As New InvoiceDetailList
-        invoicedetails.DBFind(True, InvoiceDetailList.DBFindEnum.FindAllActiveByInvoiceIDList, invoices.BuildInvoiceIDList)
+        invoicedetails.DBFind(True, InvoiceDetailList.DBFindEnum.ByInvoiceIDList, invoices.BuildInvoiceIDList)
 
         Dim processOrders As New DataSet
         processOrders.Tables.Add(New DataTable("Postings"))
@@ -518,24 +518,24 @@ Partial Public Class RequestFiller
 
         'Get Posting List
         Dim postings As New PostingList
-        postings.DBFind2(True, PostingList.DBFindEnum.FindByPostingsByResidentIDAndPostingDate, CType(sTokens(4), Object), dtFromDate, dtToDate)
+        postings.DBFind2(True, PostingList.DBFindEnum.CollectStartedBetween, CType(sTokens(4), Object), dtFromDate, dtToDate)
 
         Dim invoices As New InvoiceList
         ' A value outside OrderFilterTypeEnum matches no case and leaves no invoices.
         Dim filterType As OrderFilterTypeEnum = CType(CInt(sTokens(7)), OrderFilterTypeEnum)
         Select Case filterType
             Case OrderFilterTypeEnum.All
-                invoices.DBFind(InvoiceList.DBFindEnum.FindAllValidOrderAndCredits, postings.BuildList(PostingList.ListTypeEnum.PostingID))
+                invoices.DBFind(InvoiceList.DBFindEnum.AllowanceAndWebPackOrdersAndCreditsByPostingIDList, postings.BuildList(PostingList.ListTypeEnum.PostingID))
             Case OrderFilterTypeEnum.Allowance
-                invoices.DBFind(InvoiceList.DBFindEnum.FindByPostingIDList, postings.BuildList(PostingList.ListTypeEnum.PostingID))
+                invoices.DBFind(InvoiceList.DBFindEnum.AllowancesByPostingIDList, postings.BuildList(PostingList.ListTypeEnum.PostingID))
             Case OrderFilterTypeEnum.Family_Web_Packs
-                invoices.DBFind(InvoiceList.DBFindEnum.FindAllFamilyChild, postings.BuildList(PostingList.ListTypeEnum.PostingID))
+                invoices.DBFind(InvoiceList.DBFindEnum.WebOrdersByPostingIDList, postings.BuildList(PostingList.ListTypeEnum.PostingID))
             Case OrderFilterTypeEnum.Credits
-                invoices.DBFind(InvoiceList.DBFindEnum.FindValidCredits, postings.BuildList(PostingList.ListTypeEnum.PostingID))
+                invoices.DBFind(InvoiceList.DBFindEnum.AllowanceAndWebPackCreditsByPostingIDList, postings.BuildList(PostingList.ListTypeEnum.PostingID))
         End Select
 
         Dim invoicedetails As New InvoiceDetailList
-        invoicedetails.DBFind(True, InvoiceDetailList.DBFindEnum.FindAllActiveByInvoiceIDList, invoices.BuildInvoiceIDList)
+        invoicedetails.DBFind(True, InvoiceDetailList.DBFindEnum.ByInvoiceIDList, invoices.BuildInvoiceIDList)
 
         processOrders = New DataSet
         ' This uses the same columns and row filling as ProcessGetPostingByGUID.

@@ -16,19 +16,19 @@ Partial Public Class RequestFiller
         Dim stopDate As Date = CDate(sTokens(6))
 
         Dim Postings As New libLockdown.PostingList
-        Postings.DBFind2(True, PostingList.DBFindEnum.Find_DateStarted_BetweenEQ, sTokens(4), startDate, stopDate)
+        Postings.DBFind2(True, PostingList.DBFindEnum.CollectStartedBetween, sTokens(4), startDate, stopDate)
 
         Dim Invoices As New InvoiceList
 
         Select Case CType(sTokens(7), OrderFilterTypeEnum)
             Case OrderFilterTypeEnum.All
-                Invoices.DBFind(InvoiceList.DBFindEnum.Find_AllByInvoiceNumber, Postings.BuildList(PostingList.ListTypeEnum.PostingID), sTokens(4))
+                Invoices.DBFind(InvoiceList.DBFindEnum.AllowanceAndWebPackOrdersAndCreditsByPostingIDListAndReference, Postings.BuildList(PostingList.ListTypeEnum.PostingID), sTokens(4))
             Case OrderFilterTypeEnum.Allowance
-                Invoices.DBFind(InvoiceList.DBFindEnum.Find_AllowancesByInvoiceNumber, Postings.BuildList(PostingList.ListTypeEnum.PostingID), sTokens(4))
+                Invoices.DBFind(InvoiceList.DBFindEnum.AllowanceOrdersByPostingIDListAndReference, Postings.BuildList(PostingList.ListTypeEnum.PostingID), sTokens(4))
             Case OrderFilterTypeEnum.Family_Web_Packs
-                Invoices.DBFind(InvoiceList.DBFindEnum.Find_OrdersByInvoiceNumber, Postings.BuildList(PostingList.ListTypeEnum.PostingID), sTokens(4))
+                Invoices.DBFind(InvoiceList.DBFindEnum.WebOrdersByPostingIDListAndReference, Postings.BuildList(PostingList.ListTypeEnum.PostingID), sTokens(4))
             Case OrderFilterTypeEnum.Credits
-                Invoices.DBFind(InvoiceList.DBFindEnum.Find_CreditsByInvoiceNumber, Postings.BuildList(PostingList.ListTypeEnum.PostingID), sTokens(4))
+                Invoices.DBFind(InvoiceList.DBFindEnum.AllowanceAndWebCreditsByPostingIDListAndReference, Postings.BuildList(PostingList.ListTypeEnum.PostingID), sTokens(4))
         End Select
 
         Dim InvoiceDetails As New InvoiceDetailList
@@ -110,7 +110,7 @@ Partial Public Class RequestFiller
 
             details.InvoiceID = sTokens(5)
             details.DBFind(True, InvoiceDetailList.DBFindEnum.ByInvoiceID, entity.EntityID)
-            transactions.DBFind(True, TransactionList.DBFindEnum.Find_InvoiceIDListByEntityID, details.BuildIDList(InvoiceDetailList.BuildListTypeEnum.InvoiceID))
+            transactions.DBFind(True, TransactionList.DBFindEnum.InvoiceTransByInvoiceIDList, details.BuildIDList(InvoiceDetailList.BuildListTypeEnum.InvoiceID))
             products.DBFind(True, ProductList.DBFindEnum.ProductIDList, details.BuildIDList(InvoiceDetailList.BuildListTypeEnum.ProductID))
 
             For Each currentDetail In details
@@ -186,12 +186,12 @@ Partial Public Class RequestFiller
 
         If entities.Count > 0 Then
             Dim invoicedetails As New ResidentInvoiceDetailList
-            invoicedetails.DBFind(True, ResidentInvoiceDetailList.DBFind1Enum.Find_DateAddedBetweenGTLT, entities(0).EntityID, GlobalSettings.UserOptions.KioskOrderVerificationCutoffDate, DateNow)
+            invoicedetails.DBFind(True, ResidentInvoiceDetailList.DBFind1Enum.ByResidentEntityID, entities(0).EntityID, GlobalSettings.UserOptions.KioskOrderVerificationCutoffDate, DateNow)
             Dim invoices As New InvoiceList
             invoices.DBFind(InvoiceList.DBFindEnum.ByInvoiceIDList, invoicedetails.BuildList(ResidentInvoiceDetailList.BuildListEnum.InvoiceID), False)
             invoices.ActivateFilter("", "DateFinalized DESC", DataViewRowState.CurrentRows)
             Dim transactions As New TransactionList
-            transactions.DBFind(True, TransactionList.DBFindEnum.Find_InvoiceIDListByEntityID, invoices.BuildInvoiceIDList())
+            transactions.DBFind(True, TransactionList.DBFindEnum.InvoiceTransByInvoiceIDList, invoices.BuildInvoiceIDList())
 
             For Each inv As Invoice In invoices
                 Dim t As Transaction = transactions.FindByInvoiceID(inv.InvoiceID)
@@ -214,11 +214,11 @@ Partial Public Class RequestFiller
         Dim invoices As New InvoiceList
         Dim details As New InvoiceDetailList
         users.DBFind(UserList.DBFindEnum.AllUsers, 0)
-        entities.DBFind(True, FinancialEntityList.DBFindEnum.Find_AllWithAccountsByGroup, FinancialEntity.EntityGroupEnum.Resident, Nothing, False)
+        entities.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident, Nothing, False)
         invoices.DBFind(InvoiceList.DBFindEnum.Find_AllByDetailIDList, sTokens(4), False)
         details.DBFind(True, InvoiceDetailList.DBFindEnum.ByInvoiceIDList, invoices.BuildInvoiceIDList())
         Dim residentDetails As New ResidentInvoiceDetailList
-        residentDetails.DBFind(True, ResidentInvoiceDetailList.DBFind1Enum.Find_EntityIDListGTLT, entities.BuildEntityIDListString())
+        residentDetails.DBFind(True, ResidentInvoiceDetailList.DBFind1Enum.ByResidentEntityIDList, entities.BuildEntityIDListString())
 
         Dim ds As DataSet = DeserializeBase64(sTokens(5))
         Dim row As DataRow

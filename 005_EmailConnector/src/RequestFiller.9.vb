@@ -204,7 +204,7 @@ Partial Public Class RequestFiller
     Private Function ProcessGetFacilityFunds(sTokens() As String) As String
         Dim sMessage As New System.Text.StringBuilder
         Dim lFundList As New FinancialEntityList
-        lFundList.DBFind(True, FinancialEntityList.DBFindEnum.dbIsFund, 0, True)
+        lFundList.DBFind(True, FinancialEntityList.DBFindEnum.SiteFunds, 0, True)
 
         ' Output follows fund name order.
         lFundList.ActivateFilter("", "Name ASC", DataViewRowState.CurrentRows)
@@ -242,7 +242,7 @@ Partial Public Class RequestFiller
             Dim lEntityList As FinancialEntityList
             'Findout if the Fund is valid
             lEntityList = New FinancialEntityList
-            lEntityList.DBFind(True, FinancialEntityList.DBFindEnum.dbIsFund, 0, True)
+            lEntityList.DBFind(True, FinancialEntityList.DBFindEnum.SiteFunds, 0, True)
             Dim billingFund As FinancialEntity = lEntityList.Find(CLng(sTokens(8)))
             ' The fund must be among the funds found, active, and allowed for the current user.
             ' The caller sees errorMessage, not the exception text.
@@ -318,7 +318,7 @@ Partial Public Class RequestFiller
                 'Add in the transaction
                 Try
                     Globals.GlobalSettings.Database.JoinTransaction()
-                    billId = resident.BillInternal(Nothing, billingFund, CLng(sTokens(5)), sTokens(6), Transaction.BillTypeEnum.OtherBill, Globals.GlobalSettings.CashDrawer.BankAccountID, 0, Date.Now, Date.Now, commandGUIDString, 0, 0, 0, True, 0, False, False, Nothing, 0)
+                    billId = resident.BillInternal(Nothing, billingFund, CLng(sTokens(5)), sTokens(6), Transaction.BillTypeEnum.SalesFees, Globals.GlobalSettings.CashDrawer.BankAccountID, 0, Date.Now, Date.Now, commandGUIDString, 0, 0, 0, True, 0, False, False, Nothing, 0)
 
                     'And return success
                     returnCode = WorkflowBillResultCodes.Success
@@ -506,7 +506,7 @@ Partial Public Class RequestFiller
 
         If Not resident Is Nothing Then
             Dim residentHistoryList As New EntityHistoryList
-            residentHistoryList.DBFind(EntityHistoryList.DBFindEnum.dbEntityID, resident.EntityID)
+            residentHistoryList.DBFind(EntityHistoryList.DBFindEnum.HousingByEntityID, resident.EntityID)
 
             For Each residentHistory As EntityHistory In residentHistoryList
                 ' Any entity history record can match, not only the latest. A stored PIN of "0"

@@ -19,7 +19,7 @@ Partial Public Class LockdownService
         AutoPostOrdersLog.Debug("AutoOrderPost START for " & _User & " Date is " & Globals.GlobalSettings.UserOptions.AutoOrderPostingDate)
         If Globals.GlobalSettings.UserOptions.ProcessInterfacesInServiceOnly Then
             AutoPostOrdersLog.Debug("entering the auto order posting at " & System.DateTime.Now.ToString("MM/dd/yyyy HH:mm:ss ttt"))
-            If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ModuleAdministration) OrElse Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ModuleCheckPosting) Then
+            If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.OrderPost) OrElse Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.OffsiteOrderPost) Then
                 AutoPostOrdersLog.Debug("user " & Globals.GlobalSettings.CurrentUser.UserName & " at facility " & Globals.GlobalSettings.CurrentFacility.Name & " is allowed to post")
 
                 If Globals.GlobalSettings.UserOptions.AutoOrderPostingSetting = UserOptions.AutoOrderPosting.FullAuto Then
@@ -49,7 +49,7 @@ Partial Public Class LockdownService
 
                         'Grab list of pre-orders that need to be posted
                         preorders.DBFindUnpostedPreordersActiveOnly(fund.EntityID, Globals.GlobalSettings.UserOptions.OnsiteCustomerID)
-                        restrict.dbfind(True, RestrictionList.DBFindEnum.FacilityID, Globals.GlobalSettings.CurrentFacility.FacilityID)
+                        restrict.dbfind(True, RestrictionList.DBFindEnum.AllActiveForFacility, Globals.GlobalSettings.CurrentFacility.FacilityID)
                         AutoPostOrdersLog.Debug("pending order count is " & preorders.Count)
 
                         'Determine whether or not it's the appropriate time run the posting routine.

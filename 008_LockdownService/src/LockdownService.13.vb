@@ -48,8 +48,8 @@ Partial Public Class LockdownService
             Dim entityList As New libLockdown.FinancialEntityList
             Dim restAssignListLogicDeleted As New libLockdown.RestrictionAssignmentList
             ' Loads logically deleted assignments whose end date falls within the last day.
-            restAssignListLogicDeleted.DBFind(True, libLockdown.RestrictionAssignmentList.DBFindEnum.RestrictionID, restriction.RestrictionID, Nothing,
-                                              libLockdown.modMisc.DateNow().AddDays(-1), libLockdown.modMisc.DateNow(), libLockdown.RestrictionAssignmentList.DBFindDatesEnum.EndDate)
+            restAssignListLogicDeleted.DBFind(True, libLockdown.RestrictionAssignmentList.DBFindEnum.ByRestrictionIDActive, restriction.RestrictionID, Nothing,
+                                              libLockdown.modMisc.DateNow().AddDays(-1), libLockdown.modMisc.DateNow(), libLockdown.RestrictionAssignmentList.DBFindDatesEnum.Removed)
 
             entityList.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityGroup, libLockdown.FinancialEntity.EntityGroupEnum.Resident)
 

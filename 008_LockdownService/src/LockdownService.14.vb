@@ -30,7 +30,7 @@ Partial Public Class LockdownService
 
         If DoAutoTopOff Then
             Dim WRProperties As New ResidentPropertyList
-            WRProperties.DBFind(True, ResidentPropertyList.DBFindEnum.GetAllPropertiesForPropertyGroupID, GlobalSettings.UserOptions.WorkReleaseDebitCardPropertyGroupID(""), Nothing, 0)
+            WRProperties.DBFind(True, ResidentPropertyList.DBFindEnum.ByGroupID, GlobalSettings.UserOptions.WorkReleaseDebitCardPropertyGroupID(""), Nothing, 0)
 
             Dim sb As New Text.StringBuilder
             Dim topOffIssues As String = String.Empty
@@ -85,17 +85,17 @@ Partial Public Class LockdownService
         Try
             ' Once a day, finalize vending machine invoices
             If GlobalSettings.UserOptions.LastVendingPostTime("") < DateNow Then
-                If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.PostVend) OrElse GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.AllowUse) Then
+                If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.OnsiteOrderPost) OrElse GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.EditVendingMachines) Then
                     Dim vendingFund = GlobalSettings.SiteFunds.Find(GlobalSettings.UserOptions.DefaultSaleEntityID(""))
                     If vendingFund IsNot Nothing Then
                         Dim postedInvoices As New InvoiceList
                         Dim iExportGEPage As Boolean = False
-                        postedInvoices.DBFind(InvoiceList.DBFindEnum.InvoicesForCustomerID, vendingFund.CustomerID, False)
+                        postedInvoices.DBFind(InvoiceList.DBFindEnum.AllByCustomerSiteID, vendingFund.CustomerID, False)
                         If postedInvoices.Count > 0 Then
                             For Each postedInvoice In postedInvoices
                                 If Not postedInvoice.IsCollect Then
                                     Dim SellerTransactionList As New TransactionList()
-                                    SellerTransactionList.DBFind(True, TransactionList.DBFindEnum.GetTransactionsForInvoiceID, postedInvoice.InvoiceID)
+                                    SellerTransactionList.DBFind(True, TransactionList.DBFindEnum.InvoiceTransByInvoiceID, postedInvoice.InvoiceID)
                                     postedInvoice.FinalizeInvoice(SellerTransactionList.Item(0))
                                     postedInvoice.ExportOrderToWarehouse()
                                 End If
@@ -166,7 +166,7 @@ Partial Public Class LockdownService
             Dim SiteFund = GlobalSettings.SiteFunds.Find(GlobalSettings.UserOptions.DefaultSaleEntityID(""))
             If SiteFund IsNot Nothing Then
                 Dim postedInvoices As New InvoiceList
-                postedInvoices.DBFind(InvoiceList.DBFindEnum.GetUnfinalizedInvoices, SiteFund.CustomerID, False)
+                postedInvoices.DBFind(InvoiceList.DBFindEnum.AllNotFinalizedWithCustomerSiteID, SiteFund.CustomerID, False)
                 GlobalSettings.UserOptions.OpenUnfinalizedInvoiceStatus("") = (postedInvoices.Count > 0)
             End If
 
@@ -175,9 +175,9 @@ Partial Public Class LockdownService
                 Dim actualTransactions As New TransactionList
 
                 If GlobalSettings.UserOptions.ShowCancelledBondsOnBondOutScreen("") Then
-                    actualBondFundItems.DBFind(True, FinancialEntityList.DBFindEnum.GetAllBondSubSet_Actual, 0)
+                    actualBondFundItems.DBFind(True, FinancialEntityList.DBFindEnum.BondFunds, 0)
                 Else
-                    actualBondFundItems.DBFind(True, FinancialEntityList.DBFindEnum.GetActiveBondSubSet_Actual, 0)
+                    actualBondFundItems.DBFind(True, FinancialEntityList.DBFindEnum.BondFunds, 0)
                 End If
 
                 If actualBondFundItems.Count > 0 Then

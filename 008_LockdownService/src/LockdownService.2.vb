@@ -72,7 +72,7 @@ Partial Public Class LockdownService
                 If _TenSecTimerIterations >= 6 Then MinuteCounter += 1
 
                 If CurrentSite IsNot Nothing Then
-                    Init.InitializeSite(CurrentSite, Update.ProcessTypes.ReadyForUse)
+                    Init.InitializeSite(CurrentSite, Update.ProcessTypes.LockdownService)
                     'We need to initialize our communciations layer first, so that we can send Server Notifications for various errors if necessary.
                     'But we want to do this only the start of the service.
                     If _bServiceFirstRun Then
@@ -798,7 +798,7 @@ Partial Public Class LockdownService
                                         Dim _EndingBalance As Integer
                                         Dim _CashDrawerCountID As Integer
 
-                                        trnList.DBFind(True, TransactionList.DBFindEnum.FindByAccountID, cd.CashDrawerID)
+                                        trnList.DBFind(True, TransactionList.DBFindEnum.CashDrawerTransactionsByDrawer, cd.CashDrawerID)
                                         ' A drawer with no transactions is skipped, and its
                                         ' request is left pending for a later tick.
                                         If trnList.Count > 0 Then
@@ -845,7 +845,7 @@ Partial Public Class LockdownService
                                                     ' The count's transactions are looked up by the new
                                                     ' count ID, and the first one is reassigned from the
                                                     ' service user to the requesting user.
-                                                    sd.DBFind(True, TransactionList.DBFindEnum.FindBySlaveID, _CashDrawerCountID)
+                                                    sd.DBFind(True, TransactionList.DBFindEnum.ByMoneyCountID, _CashDrawerCountID)
                                                     sd(0).UserID = _CashDrawerEndCountUserID
                                                     sd(0).DBUpdate(Nothing)
                                                 End If

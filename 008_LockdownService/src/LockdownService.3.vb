@@ -105,7 +105,7 @@ Partial Public Class LockdownService
                 Exit Sub
             End If
 
-            initializer.InitializeSite(site, Update.ProcessTypes.CUR)
+            initializer.InitializeSite(site, Update.ProcessTypes.LockdownService)
 
             ' The three steps run one after another for each user who logs in. A failed login
             ' skips that user only.
@@ -183,7 +183,7 @@ Partial Public Class LockdownService
                 Exit Try
             End If
 
-            initializer.InitializeSite(site, Update.ProcessTypes.CUR)
+            initializer.InitializeSite(site, Update.ProcessTypes.LockdownService)
 
             ' The loop variable is the field _User, so other code reading _User sees the user this
             ' loop is on, or the last user once the loop ends.

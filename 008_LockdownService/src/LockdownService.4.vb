@@ -170,7 +170,7 @@ Partial Public Class LockdownService
                 For Each txf In txfs
                     ' The whole file name, extension included, must equal a resident account
                     ' number. Other files are skipped.
-                    If FEL.Find(FinancialEntityList.FindEnum.byAccountNumber, (txf.Name)) IsNot Nothing Then
+                    If FEL.Find(FinancialEntityList.FindEnum.ByResidentIDString, (txf.Name)) IsNot Nothing Then
                         Using bin = txf.OpenRead()
                             SharedDocument.Update(bin, txf.Name, SharedDocument.FileTypes.PhotoFolder, txf.LastWriteTimeUtc)
                         End Using
@@ -222,14 +222,14 @@ Partial Public Class LockdownService
                                         If depositFee > deposit.Amount Then depositFee = deposit.Amount
                                         deposit.Amount = deposit.Amount - depositFee
                                     End If
-                                    creditTX = WUFund.BillInternal(Nothing, Resident, deposit.Amount, deposit.DepositorName, Transaction.BillTypeEnum.WUDeposit, 0, 0, Date.Now, Date.Now, deposit.TransactionID.ToString("N"), 0, 0, 0, True, 0, True, True, Nothing, 0)
+                                    creditTX = WUFund.BillInternal(Nothing, Resident, deposit.Amount, deposit.DepositorName, Transaction.BillTypeEnum.WesternUnion, 0, 0, Date.Now, Date.Now, deposit.TransactionID.ToString("N"), 0, 0, 0, True, 0, True, True, Nothing, 0)
                                     If depositFee > 0 Then
                                         ' TL is reused here to load the credit just created, so
                                         ' the fee can be billed against that transaction.
                                         TL.DBFind(True, TransactionList.DBFindEnum.TransactionByID, creditTX)
                                         If TL.Count > 0 Then
                                             Dim WUCreditTransaction As Transaction = TL(0)
-                                            feeTx = WUFund.BillInternal(WUCreditTransaction, WFFund, depositFee, "Western Union Web Deposit Fee", Transaction.BillTypeEnum.WUDepositWebFee, 0, 0, modMisc.DateNow, modMisc.DateNow, "", 0, 0, 0, True, 0, True, True, Nothing, 0)
+                                            feeTx = WUFund.BillInternal(WUCreditTransaction, WFFund, depositFee, "Western Union Web Deposit Fee", Transaction.BillTypeEnum.WesternUnionWebDepositFee, 0, 0, modMisc.DateNow, modMisc.DateNow, "", 0, 0, 0, True, 0, True, True, Nothing, 0)
                                         Else
                                             Throw New Exception("Missing Western Union Deposit transaction with TransactionID " & creditTX)
                                         End If
@@ -433,7 +433,7 @@ Partial Public Class LockdownService
                 update.CleanupOldVersions()
             End If
 
-            Dim guiUpdate As Update = libLockdown.Update.GetUpdater(libLockdown.Update.ProcessTypes.LockdownGui)
+            Dim guiUpdate As Update = libLockdown.Update.GetUpdater(libLockdown.Update.ProcessTypes.Lockdown)
             If guiUpdate.UpdateRequired() Then
                 guiUpdate.DoUpdate()
             End If
@@ -446,7 +446,7 @@ Partial Public Class LockdownService
             If GlobalSettings.UserOptions.CollectCommissaryEnabled Then
                 Dim AutoPost As AutoPostCalculator
                 Dim rl As New RestrictionList
-                rl.dbfind(True, RestrictionList.DBFindEnum.TodaysFacilityCollectCommissaryRestrictions, modMisc.DateNow.DayOfWeek, GlobalSettings.CurrentFacility.FacilityID)
+                rl.dbfind(True, RestrictionList.DBFindEnum.ActivePostingRestrictionsByDayForFacility, modMisc.DateNow.DayOfWeek, GlobalSettings.CurrentFacility.FacilityID)
                 AutoProcessCollectCommissaryLog.Debug("Restrictions.Count = " & rl.Count)
                 ' Two restrictions for the same day could create more than one invoice for the
                 ' same posting, so the run stops here.
@@ -465,9 +465,9 @@ Partial Public Class LockdownService
                     ' A restriction's alternate time takes precedence over the global auto-post
                     ' time.
                     If rl.Item(0).UseAlternatePostTime Then
-                        AutoPost = New AutoPostCalculator(modMisc.DateNow().DayOfWeek, rl.Item(0).AlternatePostTime.TimeOfDay, GlobalSettings.CurrentFacility, Posting.Types.AutoPost)
+                        AutoPost = New AutoPostCalculator(modMisc.DateNow().DayOfWeek, rl.Item(0).AlternatePostTime.TimeOfDay, GlobalSettings.CurrentFacility, Posting.Types.Collect)
                     Else
-                        AutoPost = New AutoPostCalculator(modMisc.DateNow().DayOfWeek, GlobalSettings.UserOptions.AutoOrderPostingDate.TimeOfDay, GlobalSettings.CurrentFacility, Posting.Types.AutoPost)
+                        AutoPost = New AutoPostCalculator(modMisc.DateNow().DayOfWeek, GlobalSettings.UserOptions.AutoOrderPostingDate.TimeOfDay, GlobalSettings.CurrentFacility, Posting.Types.Collect)
                     End If
                     AutoProcessCollectCommissaryLog.Debug("AutoPost.IsValidForPost = " & AutoPost.IsValidForPost(Date.Now()))
                     AutoProcessCollectCommissaryLog.Debug("GlobalSettings.UserOptions.ForceCollectPosting = " & GlobalSettings.UserOptions.ForceCollectPosting())
@@ -500,7 +500,7 @@ Partial Public Class LockdownService
                 Dim PL As New PostingList
                 ' Only partial auto-post postings for the current facility are advanced. An
                 ' exception stops the rest of the list for this cycle.
-                PL.DBFind(True, PostingList.DBFindEnum.PartialAwaitingPostings, GlobalSettings.CurrentFacility.FacilityID, Posting.Types.AutoPost)
+                PL.DBFind(True, PostingList.DBFindEnum.AllIncompleteByFacilityIDAndType, GlobalSettings.CurrentFacility.FacilityID, Posting.Types.Collect)
                 AutoProcessCollectCommissaryLog.Debug("ProcessIncompletePostings. Postings to advance: " & PL.Count)
                 For Each p As Posting In PL
                     p.AdvancePosting(GlobalSettings.Database, Date.Now, "", "")

@@ -61,9 +61,9 @@ Partial Public Class LockdownService
                 Dim CalbemexResidentExport As New clCalbemexExport
                 Dim AllResidents As New FinancialEntityList
 
-                AllResidents.DBFind(True, FinancialEntityList.DBFindEnum.DBFind_AllEntitiesWithCalls, FinancialEntity.EntityGroupEnum.entLockdownClient)
+                AllResidents.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident)
 
-                CalbemexResidentExport.Export(AllResidents, Nothing, clCalbemexExport.ExportType.FullResidentList, DateTime.Now.ToString("MMddyyhhmmss") & ".csv")
+                CalbemexResidentExport.Export(AllResidents, Nothing, clCalbemexExport.ExportType.Complete, DateTime.Now.ToString("MMddyyhhmmss") & ".csv")
                 Globals.GlobalSettings.UserOptions.LastCalbemexExport() = DateTime.Now
             Catch ex As Exception
                 EventLogEntry("Calbemex export error: " & ex.ToString(), EventLogType.Error)
@@ -148,10 +148,10 @@ Partial Public Class LockdownService
                     System.IO.Directory.CreateDirectory(Directory)
                 End If
 
-                AllResidents.DBFind(True, FinancialEntityList.DBFindEnum.DBFind_AllEntitiesWithCalls, FinancialEntity.EntityGroupEnum.entLockdownClient)
+                AllResidents.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident)
                 CalbemexRosterExport.FirstCallFreeFieldPresent = Globals.GlobalSettings.UserOptions.CalbemexRosterExportFirstCallFree
                 CalbemexRosterExport._NameOfFile = Path.Combine(Directory, "complete" & DateTime.Now.ToString("MMddyyyyhhmmss") & ".txt")
-                CalbemexRosterExport.Export(Nothing, AllResidents, CalbemexDebitSCPInterface.ExportTypes.FullResidentList)
+                CalbemexRosterExport.Export(Nothing, AllResidents, CalbemexDebitSCPInterface.ExportTypes.Roster)
 
                 Globals.GlobalSettings.UserOptions.CalbemexRosterLastExport = DateTime.Now
             Catch ex As Exception
@@ -178,7 +178,7 @@ Partial Public Class LockdownService
                     System.IO.Directory.CreateDirectory(Directory)
                 End If
 
-                AllResidents.DBFind(True, FinancialEntityList.DBFindEnum.DBFind_AllEntitiesWithCalls, FinancialEntity.EntityGroupEnum.entLockdownClient)
+                AllResidents.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident)
                 CalbemexResidentExport.FirstCallFreeFieldPresent = Globals.GlobalSettings.UserOptions.CalbemexSCPFirstCallFree
                 CalbemexResidentExport._NameOfFile = Path.Combine(Directory, "complete" & DateTime.Now.ToString("MMddyyyyhhmmss") & ".txt")
                 CalbemexResidentExport.Export(Nothing, AllResidents)
@@ -458,9 +458,9 @@ Partial Public Class LockdownService
         End If
 
 
-        ' This ACH activity import runs only with the Old debit card library, a non-blank
+        ' This ACH activity import runs only with the Caldenex (old) debit card library, a non-blank
         ' import folder and a fund ID above zero. Only files named WRT_*.csv are taken.
-        If Globals.GlobalSettings.UserOptions.DebitCardLibrary = UserOptions.DebitCardLibraries.Old AndAlso Not String.IsNullOrWhiteSpace(Globals.GlobalSettings.UserOptions.ACHImportFolder) AndAlso Globals.GlobalSettings.UserOptions.WorkReleaseDirectDepositDebitCardFundID > 0 Then
+        If Globals.GlobalSettings.UserOptions.DebitCardLibrary = libDebitCards.ModGeneral.DebitLibrary.Caldenex AndAlso Not String.IsNullOrWhiteSpace(Globals.GlobalSettings.UserOptions.ACHImportFolder) AndAlso Globals.GlobalSettings.UserOptions.WorkReleaseDirectDepositDebitCardFundID > 0 Then
             Dim dirACH As New DirectoryInfo(Globals.GlobalSettings.UserOptions.ACHImportFolder)
             Dim file As FileInfo
 
@@ -507,7 +507,7 @@ Partial Public Class LockdownService
                 Dim AllResidents As New FinancialEntityList
                 Dim Export As New CysaRiaExport
 
-                AllResidents.DBFind(True, FinancialEntityList.DBFindEnum.DBFind_AllEntitiesWithCalls, FinancialEntity.EntityGroupEnum.entLockdownClient)
+                AllResidents.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident)
                 Export.Export(AllResidents)
             Catch ex As Exception
                 EventLogEntry("Cysaria Export failure: " & ex.Message, EventLogType.Error)
@@ -578,8 +578,8 @@ Partial Public Class LockdownService
         ' below run on this pass.
         If Globals.GlobalSettings.UserOptions.CysaRiaWSInterfaceEnabled Then
             LogToLog4Net("Starting Cysaria WS Sync: " & DateTime.Now.ToString("MM/dd/yyyy hh:mm:ss.fff tt"), EventLogType.Information, Log4NetLog)
-            _AllResidents.DBFind(True, FinancialEntityList.DBFindEnum.DBFind_AllEntitiesWithCalls, FinancialEntity.EntityGroupEnum.entLockdownClient)
-            _AllResidents.DBFind(False, FinancialEntityList.DBFindEnum.DBFind_EntitiesThatCanMakeACallWithCompleteList, FinancialEntity.EntityGroupEnum.entLockdownClient, DateToday)
+            _AllResidents.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident)
+            _AllResidents.DBFind(False, FinancialEntityList.DBFindEnum.ResidentReleaseDateAfter, FinancialEntity.EntityGroupEnum.Resident, DateToday)
             _PinExportType = Globals.GlobalSettings.UserOptions.CysariaWSExportPINType
             'Create the IO
             Dim wsIO As New CysariaSync
@@ -612,9 +612,9 @@ Partial Public Class LockdownService
                 Dim AllResidents As New FinancialEntityList
                 Dim AllRestriction As New RestrictionList
 
-                AllResidents.DBFind(True, FinancialEntityList.DBFindEnum.DBFind_AllEntitiesWithCalls, FinancialEntity.EntityGroupEnum.entLockdownClient)
+                AllResidents.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident)
                 ' The second argument is passed as 0 with DBFindAllNotDeleted.
-                AllRestriction.dbfind(RestrictionList.DBFindEnum.DBFindAllNotDeleted, 0)
+                AllRestriction.dbfind(RestrictionList.DBFindEnum.All, 0)
 
                 BasicRestrictExport.Residents = AllResidents
                 BasicRestrictExport.Restrictions = AllRestriction
@@ -827,7 +827,7 @@ Partial Public Class LockdownService
             PreBookings.DBFind(True, PreBookingList.DBFindEnum.DBFind_PreBookingsOlderThanSevenDays)
             For Each ThisPreBooking In PreBookings
                 Globals.GlobalSettings.UserOptions.OldPreBookings() &= "Name: " & ThisPreBooking.Name & " - ID: " & ThisPreBooking.ID & " - DOB: " & ThisPreBooking.DateOfBirth & vbCrLf
-                ThisPreBooking.Status = PreBooking.Statuses.Closed
+                ThisPreBooking.Status = PreBooking.Statuses.Finalized
                 AnyUpdates = True
             Next
             ' A single list update writes all of the status changes, and only when at least
@@ -966,7 +966,7 @@ Partial Public Class LockdownService
                 ResidentsGUIDList = New List(Of Guid)
                 ' Every resident found is sent by GUID. An empty list is still sent when the
                 ' find returns no residents.
-                CloseResidentList.DBFind(False, FinancialEntityList.DBFindEnum.DBFind_AllEntitiesWithCalls, FinancialEntity.EntityGroupEnum.entLockdownClient)
+                CloseResidentList.DBFind(False, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident)
                 'Add all of our resident Guid ID's to a list.
                 For Each ThisEntity In CloseResidentList
                     ResidentsGUIDList.Add(ThisEntity.GUIDRef)
@@ -1088,7 +1088,7 @@ Partial Public Class LockdownService
 
         'Start Tokenized Debit Card Altirix Rapid ACH 
         'For Sites Only
-        If Globals.GlobalSettings.UserOptions.DebitCardBarcodeScanner AndAlso Globals.GlobalSettings.UserOptions.DebitCardLibrary = UserOptions.DebitCardLibraries.NCR AndAlso DateUtcNow().Subtract(Globals.GlobalSettings.UserOptions.LastRapidACHImport).Days > 0 Then
+        If Globals.GlobalSettings.UserOptions.DebitCardBarcodeScanner AndAlso Globals.GlobalSettings.UserOptions.DebitCardLibrary = libDebitCards.ModGeneral.DebitLibrary.Rapid AndAlso DateUtcNow().Subtract(Globals.GlobalSettings.UserOptions.LastRapidACHImport).Days > 0 Then
             DebitCardsTokenized.ProcessRapidACH()
         End If
 

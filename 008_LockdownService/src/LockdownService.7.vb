@@ -19,7 +19,7 @@ Partial Public Class LockdownService
                     Dim EF As New FinancialEntityList
                     ' Only entities in the ComPro group are sent with the roster, along with the
                     ' export site code.
-                    EF.DBFind(True, FinancialEntityList.DBFindEnum.feTF_CHART_OF_ACCOUNTS_HYBON_QUARTERS, FinancialEntity.EntityGroupEnum.ComPro)
+                    EF.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident)
                     Exporter.RosterSync(Globals.GlobalSettings.UserOptions.ExportSiteCode, EF.ToList)
                 Catch ex As Exception
                     ' Only the message is logged. The exception is not rethrown, so the rest of
@@ -229,7 +229,7 @@ Partial Public Class LockdownService
             If Info.Exists Then
                 If Info.LastWriteTime < Now.AddMinutes(-Globals.GlobalSettings.UserOptions.ProductFileImportDelay) Then
                     Dim FEL As New FinancialEntityList
-                    FEL.DBFind(True, FinancialEntityList.DBFindEnum.All, FinancialEntity.EntityGroupEnum.Vending)
+                    FEL.DBFind(True, FinancialEntityList.DBFindEnum.All, FinancialEntity.EntityGroupEnum.CustomerSite)
                     ' The machines are attached to the first financial entity in the Vending
                     ' group.
                     _TFVendImport.Customer = FEL(0)

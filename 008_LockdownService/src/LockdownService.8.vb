@@ -84,7 +84,7 @@ Partial Public Class LockdownService
           Or ForceTransfer Then
           If GlobalSettings.UserOptions.IsWarehouse() Then
             Dim CL As New CustomerDetailList
-            CL.DBFind(CustomerDetailList.DBFindEnum.CustomerID, 0)
+            CL.DBFind(CustomerDetailList.DBFindEnum.All, 0)
             FileTransfer = New TransferThreadWrapper(GlobalSettings.CurrentFacility.UserOptions.EmailSiteCode(),
                                                      GlobalSettings.UserOptions.LockdownTransferEndpoint(),
                                                      GlobalSettings.CurrentFacility.UserOptions.LockdownTransferAccessToken(),

@@ -26,7 +26,7 @@ Partial Public Class LockdownService
             If GlobalSettings.UserOptions.DebitCardsEnabled AndAlso GlobalSettings.UserOptions.DebitWorkReleaseEnabled AndAlso Not GlobalSettings.UserOptions.DebitDemoMode Then
                 'We get a list of all Debit card combo transactions that have not cleared.
                 Dim tlDebitCardCombos As New TransactionList
-                tlDebitCardCombos.DBFind(True, TransactionList.DBFindEnum.ComboType, Transaction.ComboTypeEnum.DebitCardCombo)
+                tlDebitCardCombos.DBFind(True, TransactionList.DBFindEnum.ComboTransactionsByComboType, Transaction.ComboTypeEnum.DebitCardCombo)
                 ' Only combos not yet cleared are kept.
                 tlDebitCardCombos.ActivateFilter("IsCleared=0", "", DataViewRowState.CurrentRows)
                 ' Details are loaded up front because the loop reads Detail.RemoteLoadTransID for
@@ -216,7 +216,7 @@ Partial Public Class LockdownService
         End If
 
         If Date.Now > GlobalSettings.UserOptions.PositivePayExportTime Then
-            If GlobalSettings.UserOptions.PositivePayFormat = TFFileIOBase.PositivePayFormats.PositivePaySAND Then
+            If GlobalSettings.UserOptions.PositivePayFormat = TFFileIOBase.PositivePayFormats.SAND Then
                 Dim pp As New PositivePaySAND
                 Dim TransactionList As New TransactionList
                 TransactionList.DBFind(True, TransactionList.DBFindEnum.PPNoNegative, 0, CLng(0), GlobalSettings.UserOptions.PositivePayExportTime.AddDays(-1), GlobalSettings.UserOptions.PositivePayExportTime)
@@ -490,7 +490,7 @@ Partial Public Class LockdownService
         End If
 
         'Generic
-        If GlobalSettings.UserOptions.EnableAutoExport AndAlso GlobalSettings.UserOptions.PositivePayFormat = TFFileIOBase.PositivePayFormats.GenericPositive AndAlso DateNow() > GlobalSettings.UserOptions.PositivePayExportTime Then
+        If GlobalSettings.UserOptions.EnableAutoExport AndAlso GlobalSettings.UserOptions.PositivePayFormat = TFFileIOBase.PositivePayFormats.TFGeneric AndAlso DateNow() > GlobalSettings.UserOptions.PositivePayExportTime Then
             Dim pp As New GenericPositivePay
             pp.Export()
             ' The export time moves only when the export reports Success. On failure it stays in
@@ -514,7 +514,7 @@ Partial Public Class LockdownService
                 ' name or extension.
                 For Each fiOrderFile As FileInfo In dirORderList.GetFiles()
                     Try
-                        Dim ciSInterface As New CalrevelWVInterface
+                        Dim ciSInterface As New WVCalrevelInterface
                         ciSInterface.FileName = fiOrderFile.FullName
                         ciSInterface.BillingFund = GlobalSettings.SiteFunds.Find(GlobalSettings.UserOptions.DefaultSaleEntityID)
                         ciSInterface.Import(TFFileIOBase.FileLockParameters.Lock)
@@ -651,7 +651,7 @@ Partial Public Class LockdownService
                     Dim aryFi As FileInfo() = dirList.GetFiles("SettlementACH_*.csv")
                     For Each fiFile In aryFi
                         Try
-                            Dim SettlementIO As New AutoSettlementIO
+                            Dim SettlementIO As New SettlementAchImport
                             SettlementIO.FileName = fiFile.FullName
                             SettlementIO.Import(TFFileIOBase.FileLockParameters.Lock)
                             If fiFile.Exists Then

@@ -117,6 +117,8 @@ Public Class AccountList
         ''' </summary>
         AccountIDList
         All = 100
+        OrderByAccountNo
+        ResidentLDGRIDAndSubAccountType
     End Enum
 
     ''' <summary>
@@ -850,6 +852,10 @@ Public Class AccountList
                     db.DBSelectQuery(ClearRecords, _ds, da, "AccountNumber", Value)
                 Case DBFindEnum.AllByType
                     db.DBSelectQuery(ClearRecords, _ds, da, "Type", Value)
+                Case DBFindEnum.OrderByAccountNo
+                    ' Accounts of the type in Value, ordered by ascending account number.
+                    db.AddSelectParameter("AccountNumber", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    db.DBSelectQuery(ClearRecords, _ds, da, "Type", Value)
                 Case DBFindEnum.AllByNumberNegativeBalance
                     If BankAccountList IsNot Nothing AndAlso BankAccountList.Count > 0 Then
                         db.AddSelectParameter("BankAccountID", BankAccountList.MakeBankAccountListString, SearchParameter.ParamTestEnum.InList)
@@ -896,6 +902,8 @@ Public Class AccountList
                     Globals.GlobalSettings.AccountCache.CopyInto(_ds, "AccountNumber = " & Value)
                 Case DBFindEnum.AllByType
                     Globals.GlobalSettings.AccountCache.CopyInto(_ds, "Type = " & Value)
+                Case DBFindEnum.OrderByAccountNo
+                    Globals.GlobalSettings.AccountCache.CopyInto(_ds, "Type = " & Value, "AccountNumber ASC")
                 Case DBFindEnum.AllByNumberNegativeBalance
                     Globals.GlobalSettings.AccountCache.CopyInto(_ds, "Balance < 0 ")
                 Case DBFindEnum.DebtLetter2DebtAccounts, DBFindEnum.DebtLetter3DebtAccounts
@@ -1007,6 +1015,12 @@ Public Class AccountList
                     db.AddSelectParameter("EntityID", Value2)
 
                     db.DBSelectQuery(ClearRecords, _ds, da)
+                ' Value1 is the fund's ledger reference, kept as the sub-account key, and Value2
+                ' the resident's entity ID.
+                Case DBFindEnum.ResidentLDGRIDAndSubAccountType
+                    db.AddSelectParameter("SubAccountKey", Value1)
+                    db.AddSelectParameter("EntityID", Value2)
+                    db.DBSelectQuery(ClearRecords, _ds, da)
             End Select
 
         Else
@@ -1062,6 +1076,8 @@ Public Class AccountList
                     db.AddSelectParameter("EntityID", Value2)
 
                     db.DBSelectQuery(ClearRecords, _ds, da)
+                Case DBFindEnum.ResidentLDGRIDAndSubAccountType
+                    Globals.GlobalSettings.AccountCache.CopyInto(_ds, "SubAccountKey = " & Value1 & " AND EntityID = " & Value2)
             End Select
 
         End If
@@ -1320,6 +1336,14 @@ Public Class AccountList
 
         End If
 
+    End Function
+
+    ''' <summary>
+    ''' Find for the account types that are kept without a bank account (inventory, sales, cost of
+    ''' goods): the bank account ID passed on is 0.
+    ''' </summary>
+    Function Find(ByVal Type As AccountType, ByRef Entity As FinancialEntity, ByRef SecEntity As FinancialEntity, ByVal ExtraID As Long) As Account
+        Return Find(Type, Entity, SecEntity, ExtraID, 0)
     End Function
 
     ''' <summary>

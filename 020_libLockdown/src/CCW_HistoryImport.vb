@@ -279,7 +279,7 @@ Public Class CCW_HistoryImport
                               End If
                            End If
                            Try
-                              Resident.CheckDisbursement(Globals.GlobalSettings.Database, Nothing, Payee, CheckNum, CheckAmount, Comment, , , DatePosted, DatePosted, , 1, , Globals.GlobalSettings.CashDrawer.BankAccountID)
+                              Resident.CheckDisbursement(Globals.GlobalSettings.Database, Nothing, Payee, CheckNum, CheckAmount, Comment, False, False, DatePosted, DatePosted, "", 1, 0, Globals.GlobalSettings.CashDrawer.BankAccountID, False)
                            Catch ex As Exception
                               ' A reused check number is replaced by a cash disbursement of the
                               ' row's own amount, with a note. Any other exception is caught here
@@ -344,11 +344,11 @@ Public Class CCW_HistoryImport
                            Dim RelData As Object
                            ' The returned ID is used to load the release transaction. The
                            ' disbursements that follow are attached to it.
-                           RelData = Resident.ReleaseResidentOrig(3, strPayee, Comment, strCheckNum, , , , , , DatePosted, DatePosted, , , , , , , , , CashTotal)
+                           RelData = Resident.ReleaseResidentOrig(3, strPayee, Comment, strCheckNum, 0, False, 0, 0, False, DatePosted, DatePosted, "", 0, 0, Nothing, 0, 0, Nothing, 0, CashTotal, "", "")
                            Dim tl As New TransactionList
                            tl.DBFind(True, TransactionList.DBFindEnum.TransactionByID, RelData)
 
-                           If CheckTotal > 0 Then Resident.CheckDisbursement(Globals.GlobalSettings.Database, tl(0), strPayee, strCheckNum, CheckTotal, Comment, , , DatePosted, DatePosted, , 1, , Globals.GlobalSettings.CashDrawer.BankAccountID)
+                           If CheckTotal > 0 Then Resident.CheckDisbursement(Globals.GlobalSettings.Database, tl(0), strPayee, strCheckNum, CheckTotal, Comment, False, False, DatePosted, DatePosted, "", 1, 0, Globals.GlobalSettings.CashDrawer.BankAccountID, False)
                            If CashTotal > 0 Then Resident.CashDisbursement(Globals.GlobalSettings.Database, tl(0), CashTotal, Comment, True, DatePosted, DatePosted, , 1)
 
                            ' Any shortfall between the row amount and the matched detail is posted
@@ -425,7 +425,7 @@ Public Class CCW_HistoryImport
          Change = Trans("tran_amt") * 100
       End If
 
-      Dim BillNum As Object = Resident.BillInternal(Nothing, Fund, Trans("tran_amt") * 100, Comment, Transaction.BillTypeEnum.SalesFees, , , DatePosted, DatePosted, , , , , False, , False, False)
+      Dim BillNum As Object = Resident.BillInternal(Nothing, Fund, Trans("tran_amt") * 100, Comment, Transaction.BillTypeEnum.SalesFees, 0, 0, DatePosted, DatePosted, "", 0, 0, 0, False, 0, False, False, Nothing, 0)
 
       Dim tList As New TransactionList
       ' The bill is loaded by its returned ID so the payment can be applied to it.
@@ -434,7 +434,7 @@ Public Class CCW_HistoryImport
 
       ' The payment is capped at the current balance, so it never takes the account below zero.
       If Resident.GetPrimaryAccountBalance < Change Then Change = Resident.GetPrimaryAccountBalance
-      BillTran.BillPayment(BillTran, , Change, DatePosted, DatePosted, , Globals.GlobalSettings.CashDrawer.BankAccountID)
+      BillTran.BillPayment(BillTran, Nothing, Change, DatePosted, DatePosted, 0, Globals.GlobalSettings.CashDrawer.BankAccountID, False)
 
    End Sub
 

@@ -428,6 +428,8 @@ Public Class CashDrawer
     Public Enum CashDrawerTransGroupEnum
         CurrentCountTrans
         PreviousCountTrans
+        CashDeposit ' 2 and 3: deposit groups the older cash drawer report matches on; not count groups
+        CoinCashDeposit
     End Enum
     Public Function ItemGroupName(ByVal Group As CashDrawerTransGroupEnum) As String
         Select Case Group

@@ -23,6 +23,7 @@ Public Class CashDrawerList
         ByName
         ByATMCode
         NeedFillAlert
+        Banking_fee_fund_account
     End Enum
 
     Public Enum FindEnum
@@ -126,6 +127,9 @@ Public Class CashDrawerList
                 DB.AddSelectParameter("FillPercent >= AlertPercent", "", clDatabase.SearchParameter.ParamTestEnum.Passthrough, clDatabase.SearchParameter.OrderCriteriaEnum.None)
                 DB.AddSelectParameter("Name", "", clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
                 DB.DBSelectQuery(True, _ds, DA)
+            Case DBFindEnum.Banking_fee_fund_account
+                ' Drawers that have a banking fee fund account set.
+                DB.DBSelectQuery(True, _ds, DA, "BankingFeeFundID", "0", clDatabase.SearchParameter.ParamTestEnum.NotEqual)
         End Select
 
     End Function

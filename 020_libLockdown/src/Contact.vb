@@ -5,6 +5,20 @@
 Public Class Contact
     Inherits TableBase
     Protected _row As clDatabase.dsContacts.ContactsRow
+
+    ''' <summary>
+    ''' The contact's row; setting it points the contact at another row of the table, as the one a
+    ''' list added.
+    ''' </summary>
+    Public Shadows Property DataRow() As DataRow
+        Get
+            Return _Baserow
+        End Get
+        Set(ByVal Value As DataRow)
+            _row = CType(Value, clDatabase.dsContacts.ContactsRow)
+            _Baserow = _row
+        End Set
+    End Property
     ''' <summary>
     ''' Every constructor sets this back to Nothing, and Birthday relies on that to decide whether
     ''' to look up the entity.

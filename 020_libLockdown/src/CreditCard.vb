@@ -411,6 +411,19 @@ Public Class CreditCard
         Return CCAuthorizeWSPhone(TestMode, Resident, Depositor, GiftCardAmount, FeeAmount, TotalAmount, CCAuthorization, CCTransactionID, Errors, GiftCardNumber, PaymentTicket, GiftCardFund, False, 0, "", "", SourceType)
     End Function
 
+    ''' <summary>
+    ''' The phone system's charge of a resident's stored card (the request's GUID is the payment
+    ''' ticket), deposited to the resident through FundEntity. GiftCard and OldPrimaryEntityBalance
+    ''' only describe the request: FSourceTypeID already tells a gift card purchase from a charge.
+    ''' </summary>
+    Public Shared Function CCAuthorizeWSPhone(DemoMode As Boolean, UserID As FinancialEntity, nOrderTotal As Integer, ConvenienceFee As Integer, TotalWOrderAndFee As Integer, RequestGUID As Guid, FundEntity As FinancialEntity, GiftCard As Boolean, FSourceTypeID As SourceTypes, ResidentName As String, OldPrimaryEntityBalance As Long, ResidentAddress As String, ResidentZip As String) As Integer
+        Dim CCAuthorization As String = ""
+        Dim CCTransactionID As String = ""
+        Dim Errors As String = ""
+        Dim GiftCardNumber As String = ""
+        Return CCAuthorizeWSPhone(DemoMode, UserID, ResidentName, nOrderTotal, ConvenienceFee, TotalWOrderAndFee, CCAuthorization, CCTransactionID, Errors, GiftCardNumber, RequestGUID, FundEntity, False, 0, ResidentAddress, ResidentZip, FSourceTypeID)
+    End Function
+
     Public Shared Function CCAuthorizeWSPhone(TestMode As Boolean, Resident As FinancialEntity, Depositor As String, GiftCardAmount As Integer, FeeAmount As Integer, TotalAmount As Integer, ByRef CCAuthorization As String, ByRef CCTransactionID As String, ByRef Errors As String, ByRef GiftCardNumber As String, PaymentTicket As Guid, GiftCardFund As FinancialEntity, IsBondPayment As Boolean, ByRef iTransID As Integer, Address As String, ZIP As String, SourceType As SourceTypes) As Integer
         Return CCAuthorizeWSPhone(TestMode, Resident, Depositor, GiftCardAmount, FeeAmount, TotalAmount, CCAuthorization, CCTransactionID, Errors, GiftCardNumber, PaymentTicket, GiftCardFund, IsBondPayment, iTransID, Address, ZIP, "", SourceType)
     End Function

@@ -138,6 +138,10 @@ Inherits TableCollectionBase(Of CreditReason)
                 db.AddSelectParameter("CreditType", CreditReason.CreditTypes.NormalAndIXVELIOCredit, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 1)
                 db.AddSelectParameter("CreditType", CreditReason.CreditTypes.NormalAndMassAndIXVELIOCredit, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 1)
 
+            ' Active local mass-credit reasons; the caller passes no value.
+            Case DBFindEnum.FindMassCreditReasonsByAvailabilityID
+                Return DBFind(ClearRecords, DBFindEnum.LocalActiveMassCreditReasons, True)
+
             Case DBFindEnum.LocalActiveMassCreditReasons
                 db.AddSelectGroup(1, 0, LogicalOperationEnum.AndOperation)
                 db.AddSelectParameter("IsActive", Value, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
@@ -272,6 +276,8 @@ Inherits TableCollectionBase(Of CreditReason)
         AllCurrentByGuid
         AllImportedCurrent
         AllByGuid
+        FindByCreditReasonsTypeID
+        FindMassCreditReasonsByAvailabilityID
     End Enum
 
     Public Enum FindEnum

@@ -20,6 +20,14 @@ Public Class Crypto
 	End Function
 
 	''' <summary>
+	''' Encrypts the text with the IV given and the site's own key, its Lockdown Transfer access token
+	''' (hex), the secret the site shares with the receiving service.
+	''' </summary>
+	Public Shared Function EncryptAESwithRandomIV(ByVal PlainText As String, ByVal IV() As Byte) As Byte()
+		Return EncryptAES(PlainText, HexStringToByteArray(Globals.GlobalSettings.UserOptions.LockdownTransferAccessToken), IV)
+	End Function
+
+	''' <summary>
 	''' Encrypts the text (a TripleDES key and IV) with the RSA public key given as XML; the result
 	''' is Base64.
 	''' </summary>

@@ -743,7 +743,7 @@ Public Class DatabaseInitializer
     End Function
 
 
-    Public Function LoadSite(SiteName As String) As Site
+    Public Function LoadSite(Optional SiteName As String = "") As Site
         Dim oSites As New SiteList
         If SiteName.Trim.Length > 0 Then
             oSites.DBFind(SiteList.DBFindEnum.ByName, SiteName)

@@ -146,6 +146,13 @@ Public Class DebitReleaseList
             ' Adds no test, so the query runs with only what the adapter itself selects.
             Case DBFindEnum.All
 
+            ' Releases whose card hash was never stored.
+            Case DBFindEnum.Get_DebitReleaseByCardHashNull
+                db.AddSelectParameter("CardHash", 0, SearchParameter.ParamTestEnum.Null)
+            ' Releases whose card hash holds the placeholder "00".
+            Case DBFindEnum.Get_DebitReleaseByCardHash00
+                db.AddSelectParameter("CardHash", "00")
+
         End Select
 
         db.DBSelectQuery(ClearRecords, _ds, oDA)
@@ -217,6 +224,8 @@ Public Class DebitReleaseList
         UnclearedByCardProxy_Voidable = 23
         WRDebitCardLoads = 24
         WRDebitCardUnloads = 25
+        Get_DebitReleaseByCardHashNull
+        Get_DebitReleaseByCardHash00
     End Enum
 
     'This returns the newly created Release at the Entity which can be updated with changes

@@ -39,6 +39,13 @@ Public Class DeductionRule
 	End Sub
 
 	''' <summary>
+	''' A copy of SourceRule in a dataset of its own.
+	''' </summary>
+	Public Sub New(ByVal SourceRule As DeductionRule)
+		Me.New(New dsDeductionRules, SourceRule)
+	End Sub
+
+	''' <summary>
 	''' Adds to ds a copy of SourceRule's row, its DeductionRuleID included, so the copy stands in for
 	''' the source (an overridden rule in DeductionRuleList.ProcessDeductionRules).
 	''' </summary>
@@ -75,10 +82,26 @@ Public Class DeductionRule
 		ds.DeductionRules.AddDeductionRulesRow(_row)
 	End Sub
 
-	Public ReadOnly Property DeductionRuleID() As Integer
+	Public Property DeductionRuleID() As Integer
 		Get
 			Return _row.DeductionRuleID
 		End Get
+		Set(ByVal Value As Integer)
+			_row.DeductionRuleID = Value
+		End Set
+	End Property
+
+	''' <summary>
+	''' The rule's row; setting it points the rule at another row of the table, as a grid row's.
+	''' </summary>
+	Public Shadows Property DataRow() As DataRow
+		Get
+			Return _Baserow
+		End Get
+		Set(ByVal Value As DataRow)
+			_row = CType(Value, dsDeductionRules.DeductionRulesRow)
+			_Baserow = _row
+		End Set
 	End Property
 
 	Public Property Name() As String

@@ -117,6 +117,11 @@ Public Class DeductionRuleList
                 db.AddSelectParameter("IsDeleted", value1, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
                 db.AddSelectParameter("FacilityID", value2, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
                 db.AddSelectParameter("IsActive", False, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+            Case DBFind2Enum.IsOverridablePlusDeletedForFacility
+                ' Overridable rules of the facility in value2 whose deleted flag equals value1.
+                db.AddSelectParameter("IsOverrideable", True, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("IsDeleted", value1, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("FacilityID", value2, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
         End Select
         db.DBSelectQuery(ClearRecords, _ds, da)
     End Function
@@ -398,6 +403,7 @@ Public Class DeductionRuleList
     Enum DBFind2Enum
         ByDeletedStatus
         ByDeletedStatusInactive
+        IsOverridablePlusDeletedForFacility
     End Enum
     Enum BuildListEnum
         ByDeductionRuleID

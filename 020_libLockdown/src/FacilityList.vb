@@ -20,6 +20,7 @@ Public Class FacilityList
         AllActive
         ByName
         ByFacilityCode
+        FilterOutAlvoZaKiosk
     End Enum
 
 #End Region

@@ -350,6 +350,15 @@ Partial Public Class FinancialEntity
 		Return BillInternal(ParentTrans, PayToEntity, Amount, 0, Comment, Type, OverrideBankAccountID, InvoiceID, DateWritten, DatePosted, GUIDReference, ReissueNumber, OrigTransactionID, CreditOrigTransID, AttemptCollection, AutoTransactionID, FullPayment, IgnoreNSF, False, -1.0, 0, IgnoreMinCommBal, False, RCheck, JobAssignmentID, TagID)
 	End Function
 
+	''' <summary>
+	''' SubtotalAmount billed with TaxAmount of tax on top of it (none when left out), no
+	''' restriction check, job assignment or tag; the other arguments take the defaults of the
+	''' overloads above.
+	''' </summary>
+	Public Function BillInternal(ByVal ParentTrans As Transaction, ByVal PayToEntity As FinancialEntity, ByVal SubtotalAmount As Long, ByVal Comment As String, ByVal Type As Transaction.BillTypeEnum, ByVal OverrideBankAccountID As Integer, ByVal InvoiceID As Long, ByVal DateWritten As DateTime, ByVal DatePosted As DateTime, ByVal GUIDReference As String, ByVal ReissueNumber As Long, ByVal OrigTransactionID As Long, ByVal CreditOrigTransID As Long, ByVal AttemptCollection As Boolean, ByVal AutoTransactionID As Long, ByVal FullPayment As Boolean, ByVal IgnoreNSF As Boolean, Optional ByVal TaxAmount As Integer = 0) As Long
+		Return BillInternal(ParentTrans, PayToEntity, SubtotalAmount, Comment, Type, OverrideBankAccountID, InvoiceID, DateWritten, DatePosted, GUIDReference, ReissueNumber, OrigTransactionID, CreditOrigTransID, AttemptCollection, AutoTransactionID, FullPayment, IgnoreNSF, TaxAmount, False, False, False, Nothing, String.Empty, False, Nothing, String.Empty, String.Empty, 0, 0)
+	End Function
+
 	Public Function BillInternal(ByVal ParentTrans As Transaction, ByVal PayToEntity As FinancialEntity, _
 	 ByVal NonTaxableAmount As Long, _
 	 ByVal TaxableAmount As Long, _

@@ -459,6 +459,21 @@ Partial Public Class FinancialEntity
         End If
     End Sub
 
+    ''' <summary>
+    ''' Ends every active temporary restriction assignment (one set to remove itself on its date) of this entity.
+    ''' </summary>
+    Public Sub DeleteAllTempRestrictions()
+        If Me.EntityID <= 0 Then Exit Sub
+        Dim theRestrictAssignList As New RestrictionAssignmentList
+        theRestrictAssignList.DBFind(RestrictionAssignmentList.DBFindEnum.ByEntityIDActive, Me.EntityID)
+        For Each theRestrictAssign As RestrictionAssignment In theRestrictAssignList
+            If theRestrictAssign.IsAutoRemove Then
+                theRestrictAssign.RemoveAssignment()
+                theRestrictAssign.DBUpdate()
+            End If
+        Next
+    End Sub
+
     Public Sub RemoveRestrictionsOnRelease()
         'loop through all restrictions and make an instance and then look for a matching active restriction assignment
         'remove the restriction

@@ -34,6 +34,7 @@ Partial Public Class FinancialEntity
         DOCNumber
         FederalID
         SocialSecurityID
+        RFIDTag = 7 ' wristband ID type the order screen names; next free value after SocialSecurityID
 
     End Enum
 

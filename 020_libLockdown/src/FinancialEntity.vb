@@ -535,6 +535,11 @@ Partial Public Class FinancialEntity
         End Set
     End Property
 
+    ''' <summary>
+    ''' The access flag a user needs to add or change residents.
+    ''' </summary>
+    Public Const SecureAction As User.UserAccessFlag = User.UserAccessFlag.EditResidents
+
     Public Property AllowedUserID() As Integer Implements ISecurityItem.AllowedUserID
         Get
             Return _row.AllowedUserID
@@ -754,6 +759,15 @@ Partial Public Class FinancialEntity
         End Get
         Set(ByVal value As String)
             _row.SocialSecurityID = TruncateStringForDB(_row, "SocialSecurityID", value, False)
+        End Set
+    End Property
+
+    Public Property SSNString() As String
+        Get
+            Return _row.SSNString
+        End Get
+        Set(ByVal Value As String)
+            _row.SSNString = TruncateStringForDB(_row, "SSNString", Value, False)
         End Set
     End Property
 

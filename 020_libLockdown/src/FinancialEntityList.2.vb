@@ -981,6 +981,47 @@ Partial Public Class FinancialEntityList
                 myDB.AddSelectParameter("IsOnsiteCommissaryFund", True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
+
+            Case DBFindEnum.ResidentReleaseDateAfter
+                'entities of the group closed on or after Value2, e.g. residents released since today.
+                myDB.AddSelectParameter("EntityGroup", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("DateClosed", Value2, SearchParameter.ParamTestEnum.GreaterThanOrEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                If CType(Value1, Integer) = FinancialEntity.EntityGroupEnum.Resident Then
+                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                End If
+                myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
+
+            Case DBFindEnum.IsClosedAccount
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
+
+            Case DBFindEnum.SearchByFacilityResidentsEmployers
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Employer, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
+
+            Case DBFindEnum.BondingAgency
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Bondsman, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
+
+            Case DBFindEnum.FindByPhonePassword
+                'the phone password is kept in the PIN column.
+                myDB.AddSelectParameter("PIN", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
+
+            Case DBFindEnum.Alt_ID
+                'a resident's alternate IDs: booking, DOC, federal, phone order or resident ID string.
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                myDB.AddSelectParameter("BookingID", Value1.ToString, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 1)
+                myDB.AddSelectParameter("DOCNumber", Value1.ToString, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 1)
+                myDB.AddSelectParameter("FederalID", Value1.ToString, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 1)
+                myDB.AddSelectParameter("PhoneOrderID", Value1.ToString, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 1)
+                myDB.AddSelectParameter("SSNString", Value1.ToString, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 1)
+                myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
         End Select
 
     End Function

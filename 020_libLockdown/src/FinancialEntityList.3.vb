@@ -155,6 +155,16 @@ Partial Public Class FinancialEntityList
         EntityIDListForEM
         EntityIDListAndGroup
 
+        Alt_ID = 800
+        BondingAgency = 801
+        ExternalFunds = 802
+        FindByPhonePassword = 803
+        FindDisplayable = 804
+        IsClosedAccount = 805
+        ResidentReleaseDateAfter = 806
+        SearchByFacilityResidentsEmployers = 807
+        dbfRestrictionAndFeature = 808
+
     End Enum
 
     Public Enum ResidentListType

@@ -9,6 +9,21 @@ Partial Public Class FinancialEntityList
     Protected _ds As dsEntities
     Protected _table As dsEntities.EntitiesDataTable
 
+    Public Sub New()
+        _ds = New dsEntities
+        _table = _ds.Entities
+        For Each Column As DataColumn In _ds.Tables(0).Columns
+            If Column.AutoIncrement Then
+                ' Rows added in memory get IDs -1, -2, -3 and so on.
+                Column.AutoIncrementSeed = -1
+                Column.AutoIncrementStep = -1
+                Exit For
+            End If
+        Next
+        _Baseds = _ds
+        Basetable = _table
+    End Sub
+
     Public Function NewEntity() As FinancialEntity
         ' The new entity is bound to this list's dataset, not to a separate one.
         Return New FinancialEntity(_ds)
@@ -389,7 +404,7 @@ Partial Public Class FinancialEntityList
     End Function
 
     '----Public Method populates list with data from database
-    Public Function DBFind(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, ByVal Value1 As Object, ByVal Value2 As Object, ByVal Value3 As Object, ByVal bAddUserRestriction As Boolean, ByVal Restrictions As RestrictionList, ByVal Rules As RestrictionRuleList, ByVal RestrictionLogicalOperator As clDatabase.SearchParameterGroup.LogicalOperationEnum) As Object
+    Public Function DBFind(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, ByVal Value1 As Object, ByVal Value2 As Object, ByVal Value3 As Object, ByVal bAddUserRestriction As Boolean, ByVal Restrictions As RestrictionList, ByVal Rules As RestrictionRuleList, Optional ByVal RestrictionLogicalOperator As clDatabase.SearchParameterGroup.LogicalOperationEnum = clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation) As Object
         DBFind(ClearRecords, Type, Value1, Value2, Value3, Nothing, bAddUserRestriction, Restrictions, Rules, RestrictionLogicalOperator)
     End Function
 

@@ -12,7 +12,7 @@ Partial Public Class FinancialInterface
     ''' for a retry. BypassThrottle skips the minute-based throttle. AllowRetries set to False
     ''' closes the entry after this attempt whatever the result.
     ''' </summary>
-    Public Sub ProcessTransaction(AllowRetries As Boolean, BypassThrottle As Boolean)
+    Public Sub ProcessTransaction(AllowRetries As Boolean, Optional BypassThrottle As Boolean = False)
         Dim t As New FinancialInterfaceDetail
         Dim rc As ReturnCases = ReturnCases.Error
 

@@ -486,7 +486,7 @@ Public Class Globals
     ''' The Object parameter matches the timer callback signature. An exception during the check
     ''' counts as connected, so a failed check never marks the station offline.
     ''' </summary>
-    Public Sub UpdateInternetStatus(ByVal State As Object)
+    Public Sub UpdateInternetStatus(Optional ByVal State As Object = Nothing)
         Try
             If modMisc.ConnectedToInternet Then
                 InternetConnection = True

@@ -19,14 +19,14 @@ Public Class InfinityDebit
         Public Amount As Integer
     End Class
 
-    Private Shared Function Auth() As InfinityDebitTime.Authentication
+    Friend Shared Function Auth() As InfinityDebitTime.Authentication
         Dim a As New InfinityDebitTime.Authentication
         a.Username = GlobalSettings.UserOptions.InfinityDebitTimeUserName("")
         a.Password = GlobalSettings.UserOptions.InfinityDebitTimePassword("")
         Return a
     End Function
 
-    Private Shared Function Info(ByVal Resident As FinancialEntity) As InfinityDebitTime.ResidentInfo
+    Friend Shared Function Info(ByVal Resident As FinancialEntity) As InfinityDebitTime.ResidentInfo
         Dim i As New InfinityDebitTime.ResidentInfo
         i.ResidentId = Resident.PhoneInterfaceResidentID
         Return i

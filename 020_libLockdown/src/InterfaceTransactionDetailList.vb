@@ -43,6 +43,7 @@ Public Class InterfaceTransactionDetailList
         ByInterfaceTransIDAndCodeInList = 9
         ByTransactionIDInList = 10
         ByGCNumberInList = 11
+        dbfFindByInvoiceID
     End Enum
 
     Public Enum DBCountEnum
@@ -123,6 +124,12 @@ Public Class InterfaceTransactionDetailList
                 Dim listOfCode As String = "(" & 5 & "," & 26 & ")"
                 db.AddSelectParameter("InterfaceTransactionID", Value, ParamTestEnum.InList, OrderCriteriaEnum.Descending)
                 db.AddSelectParameter("InterfaceCode", listOfCode, ParamTestEnum.InList)
+                db.DBSelectQuery(ClearRecords, _ds, dara)
+
+            Case DBFindEnum.dbfFindByInvoiceID
+                ' Details of the transactions that belong to the invoice in Value.
+                db.AddJoinParameter("InterfaceTransactionDetails.TransactionID", "Transactions.TransactionID")
+                db.AddSelectParameter("Transactions.InvoiceID", Value)
                 db.DBSelectQuery(ClearRecords, _ds, dara)
         End Select
 

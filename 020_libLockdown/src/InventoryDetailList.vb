@@ -11,6 +11,16 @@ Public Class InventoryDetailList
     Protected _ds As dsInventoryDetails
     Protected _table As dsInventoryDetails.InventoryDetailsDataTable
 
+    ''' <summary>
+    ''' Totals of the rows matching SelectCriteria, counted from zero: Goods holds the taxable
+    ''' lines, NonTaxable the lines with no tax, Total the lines plus Taxes.
+    ''' </summary>
+    Public Function GetResidentTotals(ByVal SelectCriteria As String, ByRef Goods As Long, ByRef NonTaxable As Long, ByRef Taxes As Long, ByRef Total As Long) As Long
+        Dim SubTotal As Long
+        Dim ItemCount As Long
+        Return GetResidentTotals(SelectCriteria, SubTotal, Taxes, Total, ItemCount, True, 0, 0, 0, 0, 0, 0, False, True, Goods, NonTaxable)
+    End Function
+
     Public Function GetResidentTotals(ByVal SelectCriteria As String, _
                                         ByRef SubTotal As Long, _
                                         ByRef Taxes As Long, _
@@ -631,6 +641,8 @@ Public Class InventoryDetailList
         ByTransactionIDProductID = 500
         ByTypeAndProductID
         ByTypeAndTransactionAddTypeNoVoids
+        ByClosureParentProductPrice
+        FindByCreditTransactionIDs
     End Enum
 
     Public Function DBFind(ByVal ClearRecords As Boolean, _
@@ -1280,6 +1292,7 @@ Public Class InventoryDetailList
         TransactionID = 2
         InventoryDetailID = 3
         ProductID = 4
+        CreditReference = 5
     End Enum
     ''' <summary>
     ''' Always returns a valid IN list. With no rows it is "(-1)", and with TransactionIDs 10 and 12
@@ -1303,6 +1316,9 @@ Public Class InventoryDetailList
                     sb.Append(d.InventoryDetailID)
                 Case IDListTypeEnum.ProductID
                     sb.Append(d.ProductID)
+                Case IDListTypeEnum.CreditReference
+                    ' The reference holds the ID of the transaction that created the credit.
+                    sb.Append(CLng(d.CreditReference))
             End Select
 
         Next

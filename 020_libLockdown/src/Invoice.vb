@@ -37,6 +37,7 @@ Public Class Invoice
         _row.Reference = ""
         _row("CheckID") = 0
         _row("IsPaid") = False
+        _row("DatePaid") = New Date(1900, 1, 1)
         _row.Comment = ""
         _row.IsCredit = False
         _row.GUID = System.Guid.NewGuid.ToString

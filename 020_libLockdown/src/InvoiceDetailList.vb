@@ -545,6 +545,15 @@ Public Class InvoiceDetailList
     End Function
 
     ''' <summary>
+    ''' The product totals alone, the way the preorder list gives them; the group totals are dropped.
+    ''' </summary>
+    Public Function GetLimitedTotals(ByVal SelectCriteria As String, ByVal SkipID As Integer, ByRef Restriction As libLockdown.Restriction, ByRef Limits As RestrictionLimitList, ByRef UnlimitedSubTotal As Long, ByRef UnlimitedTaxes As Long, ByRef UnlimitedTotal As Long, ByRef UnlimitedItemCount As Long, ByRef LimitedSubTotal As Long, ByRef LimitedTaxes As Long, ByRef LimitedTotal As Long, Optional ByRef LimitedItemCount As Long = 0) As Object
+        Dim UnlimitedGroupSubTotal, UnlimitedGroupTaxes, UnlimitedGroupTotal, UnlimitedGroupItemCount As Long
+        Dim LimitedGroupSubTotal, LimitedGroupTaxes, LimitedGroupTotal, LimitedGroupItemCount As Long
+        Return GetLimitedTotals(SelectCriteria, SkipID, Restriction, Limits, UnlimitedSubTotal, UnlimitedTaxes, UnlimitedTotal, UnlimitedItemCount, LimitedSubTotal, LimitedTaxes, LimitedTotal, LimitedItemCount, UnlimitedGroupSubTotal, UnlimitedGroupTaxes, UnlimitedGroupTotal, UnlimitedGroupItemCount, LimitedGroupSubTotal, LimitedGroupTaxes, LimitedGroupTotal, LimitedGroupItemCount)
+    End Function
+
+    ''' <summary>
     ''' The shorter overloads use ZeroCounts True and property group 0, and discard the order counts
     ''' and property counts.
     ''' </summary>
@@ -997,6 +1006,8 @@ Public Class InvoiceDetailList
         ByInvoiceIDAndOrderEntityID
         ByInvoiceIDListAndProductCode
         ByPostingIDNotWebOrder
+        PhonecardsByInvoiceAndItemNumber
+        RestrictionExists
     End Enum
 
     Public Function DBFind(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, ByVal Value As Object) As Object
@@ -1173,6 +1184,17 @@ Public Class InvoiceDetailList
                 db.AddSelectParameter("InvoiceID", Value, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.Ascending)  'contains BeginInvoiceID, EndInvoiceID list and the invoice id's connected to any credits.
                 db.AddSelectParameter("ProductOrderCode", Value2)
                 db.DBSelectQuery(ClearRecords, _ds, dataadapter)
+            Case DBFindEnum.PhonecardsByInvoiceAndItemNumber
+                ' Value is an invoice ID list such as "(-1,4,9)" and Value2 the comma-separated
+                ' product order codes of the phone card items, rebuilt here from parsed numbers.
+                Dim codes As New System.Text.StringBuilder("(-1")
+                For Each part As String In CStr(Value2).Split(","c)
+                    codes.Append(",").Append(CLng(part.Trim()))
+                Next
+                codes.Append(")")
+                db.AddSelectParameter("InvoiceID", Value, SearchParameter.ParamTestEnum.InList)
+                db.AddSelectParameter("ProductOrderCode", codes.ToString(), SearchParameter.ParamTestEnum.InList)
+                db.DBSelectQuery(ClearRecords, _ds, dataadapter)
             Case DBFindEnum.ByPostingIDNotWebOrder
                 db.AddJoinParameter("InvoiceDetails.InvoiceID", "Invoices.InvoiceID")
                 db.AddSelectParameter("Invoices.PostingID", Value)
@@ -1268,6 +1290,7 @@ Public Class InvoiceDetailList
         ProductID = 1
         CreditInvoiceID = 2
         OrderEntityID = 3
+        PriceListID = 4
     End Enum
 
     Public Shared Function DBSum(ByVal Type As DBSumEnum, ByVal Value As Object, ByVal Value2 As Object) As Integer
@@ -1386,6 +1409,10 @@ Public Class InvoiceDetailList
                     val = Row.CreditInvoiceID.ToString()
                 Case BuildListTypeEnum.OrderEntityID
                     val = Row.OrderEntityID.ToString()
+                Case BuildListTypeEnum.PriceListID
+                    ' The price list is the one on the row's customer site detail; a site without one adds -1.
+                    Dim SiteDetail As CustomerDetail = GlobalSettings.CustomerSiteDetails.Find(Row.CustomerSIteID)
+                    val = If(SiteDetail Is Nothing, -1, SiteDetail.PriceListID.ToString())
             End Select
 
             ' Values are compared as strings and kept in first-seen order.

@@ -52,6 +52,8 @@ Public Class InvoiceList
         AllVendingOrdersNotFinalizedWithCustomerSiteID = 70
         AllNotFinalizedNotVending = 71
         AllNonCollectAfterInvoiceDateWithProductCode = 72
+        CalbemexSCPPhonecard
+        Find_AllByDetailIDList
     End Enum
 
     Protected _ds As clDatabase.dsInvoices
@@ -183,6 +185,13 @@ Public Class InvoiceList
                     ' DateFinalized. IsCollect 0 keeps only non-collect invoices.
                     db.AddSelectParameter("DateFinalized", "0", clDatabase.SearchParameter.ParamTestEnum.NotEqual, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
                     db.AddSelectParameter("IsCollect", 0, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                    db.DBSelectQuery(True, _ds, da)
+                Case DBFindEnum.CalbemexSCPPhonecard
+                    ' Value1 is the start date and Value2 the comma-separated product order codes
+                    ' of the phone card items. The codes are rebuilt by ToInvoiceIDList, so only
+                    ' parsed numbers reach the IN clause.
+                    db.AddSelectParameter("DateFinalized", Value1, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual)
+                    db.AddSelectParameter("InvoiceID IN (SELECT InvoiceID FROM InvoiceDetails WHERE ProductOrderCode IN (" & ToInvoiceIDList(Value2) & "))", 0, clDatabase.SearchParameter.ParamTestEnum.Passthrough)
                     db.DBSelectQuery(True, _ds, da)
             End Select
         End If
@@ -335,6 +344,11 @@ Public Class InvoiceList
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.ByInvoiceIDList
                 db.AddSelectParameter("InvoiceID", Value, clDatabase.SearchParameter.ParamTestEnum.InList, 0)
+                db.DBSelectQuery(ClearRecords, _ds, da)
+            Case DBFindEnum.Find_AllByDetailIDList
+                ' Invoices holding any of the invoice detail IDs in Value, a comma-separated list
+                ' rebuilt by ToInvoiceIDList so only parsed numbers reach the IN clause.
+                db.AddSelectParameter("InvoiceID IN (SELECT InvoiceID FROM InvoiceDetails WHERE InvoiceDetailID IN (" & ToInvoiceIDList(Value) & "))", 0, clDatabase.SearchParameter.ParamTestEnum.Passthrough, 0)
                 db.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.LatestOrder
                 ' Sorted by DateFinalized newest first, so the first row loaded is the latest

@@ -72,6 +72,8 @@ Public Class JobAssignmentsList
         AllByFacilityIDNoPaymentsInPeriod = 1000
         AllByFacilityIDAndLocation1WithJobFilterNoPaymentsInPeriod = 1001
         AllByEntityIDAndFacilityIDNoPaymentsInPeriod = 1002
+        dbfind_RecurringByFacilityID
+        JobID
     End Enum
 
     ''' <summary>
@@ -330,6 +332,12 @@ Public Class JobAssignmentsList
             Case DBFindEnum.AllActiveByJobID
                 db.AddSelectParameter("IsDeleted", 0, clDatabase.SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                 db.AddSelectParameter("IsActive", 1, clDatabase.SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("JobID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.DBSelectQuery(ClearRecords, _ds, adapter)
+
+            ' Every undeleted assignment of the job in Value, active or not.
+            Case DBFindEnum.JobID
+                db.AddSelectParameter("IsDeleted", 0, clDatabase.SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                 db.AddSelectParameter("JobID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                 db.DBSelectQuery(ClearRecords, _ds, adapter)
 

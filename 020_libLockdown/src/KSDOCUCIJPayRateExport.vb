@@ -27,16 +27,29 @@ Public Class KSDOCJUVCreditDetailsExport
         End Set
     End Property
 
+    ''' <summary>The folder, file name suffix and facility list of the juvenile credit export.</summary>
+    Protected Overridable Function ExportFolder() As String
+        Return GlobalSettings.UserOptions.KSDOCJUVCreditExportFolder("")
+    End Function
+
+    Protected Overridable Function FileSuffix() As String
+        Return "_J"
+    End Function
+
+    Protected Overridable Function ExportFacilities() As String
+        Return GlobalSettings.UserOptions.KSDOCJUVExportFacilities("")
+    End Function
+
     ''' <summary>
     ''' The file name is BKPUSRFC, today's date as MMddyyyy, then _J, with no extension. A file
     ''' of the same name from an earlier run that day is deleted first.
     ''' </summary>
     Public Sub ExportBatchFile()
         'If system.io.file.exists of batchfile then delete it. Overwrite it
-        If File.Exists(Path.Combine(GlobalSettings.UserOptions.KSDOCJUVCreditExportFolder(""), "BKPUSRFC" & DateTime.Now.ToString("MMddyyyy") & "_J")) Then
-            File.Delete(Path.Combine(GlobalSettings.UserOptions.KSDOCJUVCreditExportFolder(""), "BKPUSRFC" & DateTime.Now.ToString("MMddyyyy") & "_J"))
+        If File.Exists(Path.Combine(ExportFolder(), "BKPUSRFC" & DateTime.Now.ToString("MMddyyyy") & FileSuffix())) Then
+            File.Delete(Path.Combine(ExportFolder(), "BKPUSRFC" & DateTime.Now.ToString("MMddyyyy") & FileSuffix()))
         End If
-        _FileName = Path.Combine(GlobalSettings.UserOptions.KSDOCJUVCreditExportFolder(""), "BKPUSRFC" & DateTime.Now.ToString("MMddyyyy") & "_J")
+        _FileName = Path.Combine(ExportFolder(), "BKPUSRFC" & DateTime.Now.ToString("MMddyyyy") & FileSuffix())
 
         ''Retrieves the information from the database.
 
@@ -68,7 +81,7 @@ Public Class KSDOCJUVCreditDetailsExport
         FinancialEntityList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.CustomerSite)
         ' The setting is a comma-separated list of facility IDs. An entry that fails to parse
         ' is left at 0, and an empty setting gives the single ID 0.
-        Dim FacilityListStrings() As String = GlobalSettings.UserOptions.KSDOCJUVExportFacilities("").Split(","c)
+        Dim FacilityListStrings() As String = ExportFacilities().Split(","c)
         Dim FacilityList(FacilityListStrings.Length - 1) As Integer
         For i As Integer = 0 To FacilityListStrings.Length - 1
             Try

@@ -46,6 +46,7 @@ Public Class KioskTransactionList
         ByGUID = 9
         AllUnpostedByEntityID = 10
         PendingATMTransactions = 11
+        NotPosted
     End Enum
 
     ''' <summary>
@@ -87,6 +88,12 @@ Public Class KioskTransactionList
             Case DBFindEnum.AllUnpostedByEntityID
                 db.AddSelectParameter("IsPosted", 0, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
                 db.AddSelectParameter("EntityID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.DBSelectQuery(ClearRecords, _ds, da)
+
+            Case DBFindEnum.NotPosted
+                ' Unposted transactions of the kiosk whose ATM code is in Value.
+                db.AddSelectParameter("IsPosted", 0, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("ATMCode", Value, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
                 db.DBSelectQuery(ClearRecords, _ds, da)
 
             Case DBFindEnum.AllExportableUnexported

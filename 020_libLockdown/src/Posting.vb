@@ -30,6 +30,7 @@ Public Class Posting
     Public Enum Types As Byte
         Collect = 0
         Standard = 1
+        All = 255
     End Enum
 
 

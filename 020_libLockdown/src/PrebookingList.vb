@@ -35,9 +35,10 @@ Public Class PreBookingList
         NotFinalizedOld
         ByTransactionID
         ByResidentID
+        DBFind_PreBookingsOlderThanSevenDays
     End Enum
 
-    Public Function DBFind(ClearRecords As Boolean, Type As DBFindEnum, Value As Object) As Object
+    Public Function DBFind(ClearRecords As Boolean, Type As DBFindEnum, Optional Value As Object = Nothing) As Object
         Dim db As clDatabase.Database = GlobalSettings.Database
         Dim adapter As System.Data.IDbDataAdapter = GlobalSettings.Database.TableAdapters.PreBookings.DataAdapter
 
@@ -66,6 +67,13 @@ Public Class PreBookingList
                 ' The cutoff uses local time. A call at 10:00 matches rows created at or before
                 ' 10:00 two days earlier.
                 db.AddSelectParameter("DateCreated", Date.Now.AddDays(-2), clDatabase.SearchParameter.ParamTestEnum.LessThanOrEqual, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+
+                db.DBSelectQuery(ClearRecords, _ds, CType(adapter, System.Data.SqlClient.SqlDataAdapter))
+            Case DBFindEnum.DBFind_PreBookingsOlderThanSevenDays
+                ' Pre-bookings neither finalized nor voided, created seven or more days ago.
+                db.AddSelectParameter("Status", PreBooking.Statuses.Finalized, clDatabase.SearchParameter.ParamTestEnum.NotEqual, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("Status", PreBooking.Statuses.Voided, clDatabase.SearchParameter.ParamTestEnum.NotEqual, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
+                db.AddSelectParameter("DateCreated", Date.Now.AddDays(-7), clDatabase.SearchParameter.ParamTestEnum.LessThanOrEqual, clDatabase.SearchParameter.OrderCriteriaEnum.None, False, 0)
 
                 db.DBSelectQuery(ClearRecords, _ds, CType(adapter, System.Data.SqlClient.SqlDataAdapter))
             Case DBFindEnum.ByTransactionID

@@ -38,6 +38,8 @@ Public Class PreorderList
         PostedVendOrderByResidentVendMachineAndProduct = 9
         AllUnpostedContainingProductPrice = 10
         AllPostedPreordersBeforeThisDate = 11
+        dbfPreordersBySite
+        dbfUnassigned
     End Enum
 
     Public Enum CollectSplitOption
@@ -117,6 +119,12 @@ Public Class PreorderList
                     unposted = False
                     .AddSelectParameter("IsPosted", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                     .AddSelectParameter("DateUpdated", Value, SearchParameter.ParamTestEnum.LessThan, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                Case DBFindEnum.dbfPreordersBySite
+                    ' Unposted preorders of the customer site in Value.
+                    .AddSelectParameter("CustomerSiteID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                Case DBFindEnum.dbfUnassigned
+                    ' Unposted preorders not assigned to any customer site.
+                    .AddSelectParameter("CustomerSiteID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
             End Select
             If unposted Then .AddSelectParameter("IsPosted", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
             If IgnoreVendOrders AndAlso Type <> DBFindEnum.EntityUnpostedVendingMachine AndAlso Type <> DBFindEnum.PostedVendOrderByResidentVendMachineAndProduct Then
@@ -282,7 +290,7 @@ Public Class PreorderList
     ''' customer site's prices. Indigent items of an indigent resident cost him nothing.
     ''' Returns the total.
     ''' </summary>
-    Public Function GetTotals(ByVal SelectCriteria As String, ByVal FilterGroupID As Long, ByRef SubTotal As Long, ByRef Taxes As Long, Optional ByRef Total As Long = 0, Optional ByRef ItemCount As Long = 0, Optional ByVal ZeroCounts As Boolean = True, Optional ByVal IsIndigent As Boolean = False, Optional ByVal IndigentIndicator As Integer = 0, Optional ByVal CustomerSiteID As Integer = 0, Optional ByVal VendingMachineID As Integer = 0, Optional ByVal CurrentPrice As ProductPrice = Nothing) As Long
+    Public Function GetTotals(Optional ByVal SelectCriteria As String = "", Optional ByVal FilterGroupID As Long = 0, Optional ByRef SubTotal As Long = 0, Optional ByRef Taxes As Long = 0, Optional ByRef Total As Long = 0, Optional ByRef ItemCount As Long = 0, Optional ByVal ZeroCounts As Boolean = True, Optional ByVal IsIndigent As Boolean = False, Optional ByVal IndigentIndicator As Integer = 0, Optional ByVal CustomerSiteID As Integer = 0, Optional ByVal VendingMachineID As Integer = 0, Optional ByVal CurrentPrice As ProductPrice = Nothing) As Long
         If ZeroCounts Then
             SubTotal = 0
             Taxes = 0

@@ -31,17 +31,36 @@ Public Class PriceListList
         ByID = 2
         ByName = 3
         ByIDList = 4
+        ByID_OrderBy_Description
     End Enum
 
     Public Function DBFind(ByVal Type As DBFindEnum, Optional ByVal Value As Object = Nothing) As Object
         Return DBFind(True, Type, Value)
     End Function
 
+    ''' <summary>
+    ''' GetAll False loads only the price lists the current user may see.
+    ''' </summary>
+    Public Function DBFind(ByVal Type As DBFindEnum, ByVal Value As Object, ByVal GetAll As Boolean) As Object
+        Return DBFind(True, Type, Value, Not GetAll)
+    End Function
+
     Public Function DBFind(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, Optional ByVal Value As Object = Nothing) As Object
+        Return DBFind(ClearRecords, Type, Value, False)
+    End Function
+
+    ''' <summary>
+    ''' With AddUserRestriction only the price lists whose AllowedUserID is 0, the current user or a
+    ''' group of the user are loaded, the same rule as for bank accounts.
+    ''' </summary>
+    Public Function DBFind(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, ByVal Value As Object, ByVal AddUserRestriction As Boolean) As Object
         With Globals.GlobalSettings.Database
             Dim adapter As IDbDataAdapter = .TableAdapters.PriceLists.DataAdapter
             If ClearRecords Then Clear()
             _iCurrentRow = 0
+            If AddUserRestriction Then
+                Call New BankAccountList().AddUserRestriction(Globals.GlobalSettings.Database, False)
+            End If
             Select Case Type
                 Case DBFindEnum.All
                     .DBSelectQuery(ClearRecords, _ds, adapter, "PriceListID", 0, SearchParameter.ParamTestEnum.NotEqual)

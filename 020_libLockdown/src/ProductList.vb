@@ -36,6 +36,10 @@ Public Class ProductList
         ActiveProductsSoldByPriceListID = 7
         NotOnsiteProducts = 8
         LoadByProductOrderCodeAndIsOnsiteItem = 9
+        FindByFundID
+        dbfAllActiveNotManagerItem
+        dbfAllActiveBulk
+        eProductIsBulk
     End Enum
 
     Public Function DBFind(ByVal Type As DBFindEnum, ByVal Value As Object) As Object
@@ -79,6 +83,12 @@ Public Class ProductList
                     prices.DeactivateFilter()
                     .AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                     .AddSelectParameter("ProductID", ids, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .DBSelectQuery(ClearRecords, _ds, adapter)
+                Case DBFindEnum.eProductIsBulk, DBFindEnum.dbfAllActiveBulk
+                    ' A bulk product is a kit made of exactly one part line.
+                    If Type = DBFindEnum.dbfAllActiveBulk Then .AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .AddSelectParameter("IsKit", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .AddSelectParameter(" ProductID IN (SELECT KitProductID FROM KitProducts GROUP BY KitProductID HAVING COUNT(*) = 1) ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, 0)
                     .DBSelectQuery(ClearRecords, _ds, adapter)
             End Select
         End With

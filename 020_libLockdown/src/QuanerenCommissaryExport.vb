@@ -40,4 +40,15 @@ Public Class QuanerenCommissaryExport
         ExportedFiles.Add(FileName)
     End Sub
 
+    ''' <summary>
+    ''' For a station without the shared folders: the export of the invoice is saved as a pending
+    ''' export, which runs Export into ExportFolder where the folder can be reached.
+    ''' </summary>
+    Public Sub CreatePendingExport(ByVal InvoiceID As Integer)
+        Dim PE As New PEQuanerenCommissaryExport
+        PE.InvoiceID = InvoiceID
+        PE.ExportFolder = ExportFolder
+        PE.SaveExport()
+    End Sub
+
 End Class

@@ -201,6 +201,7 @@ Public Class ResidentEvent
         NotPrinted
         AttemptingToPrint
         Printed
+        PrintingProcessFailed ' 3: the print run threw; not retried as NotPrinted would be
     End Enum
     Protected Overrides Sub Validate()
         If _row.EntityID < 1 Then Throw New ArgumentException("You must specify an EntityID.")

@@ -281,6 +281,18 @@ Public Class ResidentProperty
 		End Set
 	End Property
 
+	''' <summary>
+	''' The transaction the item was sold or billed with (column TransID); 0 for none.
+	''' </summary>
+	Public Property TransactionID() As Integer
+		Get
+			Return _row.TransID
+		End Get
+		Set(ByVal Value As Integer)
+			_row.TransID = Value
+		End Set
+	End Property
+
 	Public Property GUIDReference() As String
 		Get
 			Return _row.GUIDReference
@@ -394,6 +406,14 @@ Public Class ResidentProperty
 		If Batch Is Nothing Then Return ""
 		Return Batch.ToString
 	End Function
+
+	''' <summary>
+	''' Ties the item to the transaction TransactionID, then saves it as below.
+	''' </summary>
+	Public Sub UpdateProperty(ByVal FixProperty As Boolean, ByVal TransactionID As Long)
+		_row.TransID = CInt(TransactionID)
+		UpdateProperty(FixProperty)
+	End Sub
 
 	''' <summary>
 	''' Saves the row: inserted when new, otherwise updated, stamped with the user who changed it.

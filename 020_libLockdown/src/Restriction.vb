@@ -180,6 +180,18 @@ Public Class Restriction
         End Set
     End Property
 
+    ''' <summary>
+    ''' True keeps the restriction out of the kiosk's menu check (column ExcludeFromKioskMenu).
+    ''' </summary>
+    Public Property ExcludeFromKioskMenuCheck() As Boolean
+        Get
+            Return CBool(_row("ExcludeFromKioskMenu"))
+        End Get
+        Set(ByVal Value As Boolean)
+            _row("ExcludeFromKioskMenu") = Value
+        End Set
+    End Property
+
     Public Property FacilityID() As Integer
         Get
             Return _row.FacilityID
@@ -270,12 +282,48 @@ Public Class Restriction
         End Set
     End Property
 
+    Public Property IsAutoRemove() As Boolean
+        Get
+            Return _row.IsAutoRemove
+        End Get
+        Set(ByVal Value As Boolean)
+            _row.IsAutoRemove = Value
+        End Set
+    End Property
+
     Public Property IsManualAssign() As Boolean
         Get
             Return _row.IsManualAssign
         End Get
         Set(ByVal Value As Boolean)
             _row.IsManualAssign = Value
+        End Set
+    End Property
+
+    Public Property IsOverridable() As Boolean
+        Get
+            Return _row.IsOverridable
+        End Get
+        Set(ByVal Value As Boolean)
+            _row.IsOverridable = Value
+        End Set
+    End Property
+
+    Public Property IsPretax() As Boolean
+        Get
+            Return _row.IsPretax
+        End Get
+        Set(ByVal Value As Boolean)
+            _row.IsPretax = Value
+        End Set
+    End Property
+
+    Public Property IsScanReject() As Boolean
+        Get
+            Return _row.IsScanReject
+        End Get
+        Set(ByVal Value As Boolean)
+            _row.IsScanReject = Value
         End Set
     End Property
 
@@ -360,6 +408,15 @@ Public Class Restriction
         End Set
     End Property
 
+    Public Property PriceListID() As Integer
+        Get
+            Return _row.PriceListID
+        End Get
+        Set(ByVal Value As Integer)
+            _row.PriceListID = Value
+        End Set
+    End Property
+
     Public Property PrimaryBankAccountID() As Integer
         Get
             Return If(IsDBNull(_row("PrimaryBankAccount")), 0, CType(_row("PrimaryBankAccount"), Integer))
@@ -420,6 +477,15 @@ Public Class Restriction
         End Get
         Set(ByVal Value As Boolean)
             _row.UseAlternatePostTime = Value
+        End Set
+    End Property
+
+    Public Property VendingOnly() As Boolean
+        Get
+            Return _row.VendingOnly
+        End Get
+        Set(ByVal Value As Boolean)
+            _row.VendingOnly = Value
         End Set
     End Property
 #End Region

@@ -59,6 +59,7 @@ Public Class RestrictionList
         ActiveWithPriorityLvl = 21
         ActiveWithPriorityLvlIncludeSpecifiedID = 22
         ActiveByIDList = 19
+        DBFindNonCrimAndWorkRelease = 25
     End Enum
     Function dbfind(ByVal Type As DBFindEnum, Optional ByVal Value As Object = Nothing) As Object
         ' This overload always clears the list before the query.

@@ -249,7 +249,7 @@ Public Class StationConfig
         End Get
     End Property
 
-    ReadOnly Property DBConnectString(ByVal DBName As String) As String
+    ReadOnly Property DBConnectString(Optional ByVal DBName As String = "") As String
         Get
             Dim Instance As String = ""
             If Me._SQLServerInstanceName.Length > 0 Then Instance = "\" & Me._SQLServerInstanceName

@@ -82,6 +82,11 @@ Public MustInherit Class TFFileIOBase
         Enterprise
         CBDaltaVik
         TFGeneric
+        ' Values 32 on: formats named by the export screens, added after the stored ones.
+        SAND
+        PeoplesBank
+        Template
+        AssuredPmtSysInc
     End Enum
 
     Class ExportObject
@@ -261,6 +266,38 @@ Public MustInherit Class TFFileIOBase
     JailTrackerV2
     TFGeneric
     SyvaRa
+    ' Values 126 on: interfaces named by the program's option screens, added after the stored ones.
+    ACI_LANDAVEL
+    AIS
+    Denton
+    DigitalTechnologies
+    FutureTech
+    GenericLANDAVEL2
+    Iberia
+    JMSXMLInterface
+    JPS_ST
+    LANDAVEL
+    LANDAVELLeg
+    LANDAVELLeg2013
+    NCICJMS
+    NewLifeVision
+    NorthLasVegas
+    OPUS
+    PaidTypeSyncService
+    PolicePalRMS
+    PortsmouthOSSI
+    Quaneren
+    QuanerenCommissary
+    QuanerenFinancial
+    QuanerenLANDAVEL
+    QuanerenXML
+    Selvinix
+    Solnotra
+    StateStreet
+    SunGard_OSSI2
+    SungardSILRMS
+    TIGERTEXT
+    XJail
   End Enum
 
   Structure SharedFolderKeys

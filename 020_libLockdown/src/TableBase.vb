@@ -176,6 +176,13 @@ Public Class TableBase
 	End Property
 
 	''' <summary>
+	''' Marks the row's changes as taken, without saving them: IsDirty turns False.
+	''' </summary>
+	Public Sub AcceptChanges()
+		_Baserow.AcceptChanges()
+	End Sub
+
+	''' <summary>
 	''' True when the field's value differs from the one last read from or written to the database;
 	''' always True for a row not yet saved.
 	''' </summary>

@@ -347,6 +347,24 @@ Partial Public Class Transaction
         End Select
     End Function
 
+    ''' <summary>
+    ''' The newest transaction of this one's reissue chain: this one when it was never reissued,
+    ''' else the latest reissue of it, followed on through the reissues of that reissue.
+    ''' </summary>
+    Public Function DBGetLatestReissueTransaction() As Transaction
+        Dim Latest As Transaction = Me
+        Do
+            Dim Reissues As New TransactionList
+            Reissues.DBFind(True, TransactionList.DBFindEnum.ReissuesForTransaction, Latest)
+            If Reissues.Count = 0 Then Return Latest
+            Dim Newest As Transaction = Reissues.Item(0)
+            For Each Reissue As Transaction In Reissues
+                If Reissue.TransactionID > Newest.TransactionID Then Newest = Reissue
+            Next
+            Latest = Newest
+        Loop
+    End Function
+
     '''/// <summary>
     '''/// Get the reissue type corresponding to the type of this transaction.
     '''/// </summary>

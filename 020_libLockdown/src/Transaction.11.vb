@@ -218,6 +218,15 @@ Partial Public Class Transaction
         End Set
     End Property
 
+    ''' <summary>
+    ''' The purchase order statuses kept in Tag beside those DisplayStatus names by number; the
+    ''' purchase order screen toggles between the two.
+    ''' </summary>
+    Public Enum TagEnum
+        POTaggedOnHold = 5003
+        POTaggedOwing = 5004
+    End Enum
+
     Public ReadOnly Property DisplayStatus() As String
         Get
             Dim RetVal As String = ""
@@ -228,6 +237,8 @@ Partial Public Class Transaction
                 Case 5000 : RetVal = "Processed"
                 Case 5001 : RetVal = "Pulled"
                 Case 5002 : RetVal = "Shipped"
+                Case TagEnum.POTaggedOnHold : RetVal = "On Hold"
+                Case TagEnum.POTaggedOwing : RetVal = "Owing"
                 Case 0 : RetVal = ""
             End Select
 
@@ -601,6 +612,40 @@ Partial Public Class Transaction
 
         Return BondsmanPayment.TransactionID
 
+    End Function
+    ''' <summary>
+    ''' CheckForMissingPayments for a bond about to be swept to its bond fund (the bond sweep): the
+    ''' resident is read from the bond, and a bond of another fund is reported too. ParentTrans, the
+    ''' posting the sweep runs under, takes no part in the check.
+    ''' </summary>
+    Public Function CheckForMissingPayments(ByVal ParentTrans As Transaction, ByVal Fund As FinancialEntity) As String
+        If Fund IsNot Nothing AndAlso SecEntityID <> Fund.EntityID Then Return "Bond " & TransactionID & " does not belong to " & Fund.DisplayName & "."
+        Dim Residents As New FinancialEntityList
+        Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, PrimaryEntityID)
+        If Residents.Count = 0 Then Return "Bond " & TransactionID & " has no resident."
+        Return CheckForMissingPayments(Residents.Item(0))
+    End Function
+
+    ''' <summary>
+    ''' What is still owed on this bond, as BondPayment splits a payment: the principal not yet
+    ''' collected (a tenth of the bond for a percent-deposit bond, none once a bondsman paid it) plus
+    ''' what is left of both fees. 0 for a cancelled bond and for a transaction that is no bond.
+    ''' </summary>
+    Public Function GetBondOwedAmount() As Long
+        If Type <> TransactionType.Bond Then Return 0
+        Dim details As New TransactionDetailList
+        details.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, TransactionID)
+        If details.Count = 0 Then Return 0
+        Dim Detail As TransactionDetail = details.Item(0)
+        If Detail.BondStatus = TransactionDetail.BondStatuses.Cancelled OrElse Detail.BondStatus = TransactionDetail.BondStatuses.CancelledOnRelease Then Return 0
+        Dim Owed As Long = 0
+        If Detail.BondStatus <> TransactionDetail.BondStatuses.BondsmanPay Then
+            Dim Principal As Long = If(Detail.BondPercentDeposit, CInt(WriteAmount / 10), WriteAmount)
+            Owed = Math.Max(0, Principal - ClrAmount)
+        End If
+        Owed += Math.Max(0, Detail.BondFeeAmount - Detail.BondFeeCollected)
+        Owed += Math.Max(0, Detail.SecondBondFeeAmount - Detail.SecondBondFeeCollected)
+        Return Owed
     End Function
 
     ''' <summary>

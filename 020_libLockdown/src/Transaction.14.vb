@@ -167,6 +167,15 @@ Partial Public Class Transaction
         OutPayACH = 10
         BondPaymentCombo = 11
         ReceiveAndBill = 12
+        Adjustment = 13
+        FilingFee = 14
+        DepositSanctionCombo = 15
+        Original = 16
+        FoodCharge = 17
+        ctCredit = 18
+        Money = 19
+        InvoiceBillSideID = 20
+        DebitCardCombo = 21
     End Enum
 
     ''' <summary>
@@ -396,6 +405,297 @@ Partial Public Class Transaction
         PrepaidPhoneCredit = 36800
         PrepaidPhoneDebit = 36900
         BillWriteoff = 37000
+        ' Types named by the application, the services and the e-mail connector. Numbers 40000 and up follow
+        ' the base / base+1 (void or reversal) pattern; 90000 and up are balance-marker types read by the
+        ' balance reports. Names carrying a number (eJournal7001) keep that number.
+        None = 0 'no type; ShowFixScreen passes 0 for no second type
+        eDebitMemo6000 = 6000
+        eDebitMemoVoid6001 = 6001
+        eJournalVoid7000 = 7000
+        eJournal7001 = 7001
+        eInterestCreditCardVoid9000 = 9000
+        eInterestCreditCard9001 = 9001
+        WriteOffAccount = 12001 'the DOC balance report reads it against CloseEntity (14000) with the 2000 step
+        eDebitCardPurchaseVoid19200 = 19200
+        eDebitCardPurchase19201 = 19201
+        eTransferVoid31000 = 31000
+        eTransfer31001 = 31001
+        eCreditCardPayment32000 = 32000
+        eCreditCardPaymentVoid32001 = 32001
+        ClothesIN = 40000
+        ClothesOUT = 40100
+        ResidentDeposit = 40200
+        ResidentDisbursement = 40300
+        ResidentDebitMemo = 40400
+        WorkCrewMoneyAdjustment = 40500
+        WorkCrewMoneyAdjustmentCancellation = 40501
+        FacilityMoneyAdjustments = 40600
+        FacilityMoneyAdjustmentsCancellation = 40601
+        FacilityRevenueAdjustment = 40700
+        FacilityRevenueAdjustmentCancellation = 40701
+        Reclassification = 40800
+        ReclassificationCancellation = 40801
+        StatusChange = 40900
+        StatusChangeCancellation = 40901
+        FacilityMoveMoney = 41000
+        FacilityMoveMoneyCancellation = 41001
+        ApplicationUpdate = 41100
+        ApplicationUpdateCancellation = 41101
+        ProductAdjustmentDecrease = 41200
+        ProductAdjustmentDecreaseCredit = 41300
+        ProductAdjustmentIncrease = 41400
+        ProductAdjustmentIncreaseDebit = 41500
+        ArchiveInventoryAdjustmentDecrease = 41600
+        ArchiveInventoryAdjustmentDecreaseCredit = 41700
+        ArchiveInventoryAdjustmentIncrease = 41800
+        ArchiveInventoryAdjustmentIncreaseDebit = 41900
+        ProductAdjustmentBackorderDecrease = 42000
+        ProductAdjustmentBackorderDecreaseDebit = 42100
+        ProductAdjustmentBackorderIncrease = 42200
+        ProductAdjustmentBackorderIncreaseCredit = 42300
+        ArchiveInventoryAdjustmentBackorderDecrease = 42400
+        ArchiveInventoryAdjustmentBackorderDecreaseDebit = 42500
+        ArchiveInventoryAdjustmentBackorderIncrease = 42600
+        ArchiveInventoryAdjustmentBackorderIncreaseCredit = 42700
+        ErrorAdjustmentDecrease = 42800
+        ErrorAdjustmentIncrease = 42900
+        ProductConversionIncrease = 43000
+        ProductConversionDecrease = 43100
+        BillDetail = 43200
+        BillDetailCredit = 43300
+        Fee = 43500
+        DebtCollect = 43600
+        DebtCollectReversal = 43601
+        Encumbrance = 43700
+        EncumbranceReversal = 43701
+        Lien = 43800
+        LienReversal = 43801
+        ComboAdjustment = 43900
+        CourtBond = 44000
+        eCBOTXG_EFT_Deposit = 44100
+        OneTimeExp = 44200
+        Reversal = 44600
+        ID = 44700
+        Debt_Payment = 44800
+        AdjustmentTransaction = 45100
+        BVDeposit = 45200
+        ZerodBalanceWarrantAuto = 45400
+        ZerodBalanceWarrantManual = 45500
+        BVAdjustment = 45600
+        CheckWDraw = 45700
+        BVTransfer = 45800
+        CheckWDraw_BackOffice = 45900
+        COCash = 46000
+        COCheck = 46100
+        COMoney_Order = 46200
+        DriverCashExport = 46300
+        DriverFundMoneyOrder = 46400
+        BVTransfer_Alternate = 46500
+        BVWDraw = 46600
+        DebitCardOrdered = 46700
+        WatchFund = 46800
+        AddFunds = 46900
+        DebitAdjustment = 47000
+        CreditBoxCheck = 47100
+        CreditECheck = 47200
+        CreditDebitCard = 47300
+        DebitCardBalance = 47400
+        BillAdded = 47500
+        BillPaid = 47600
+        CreditCardOrdered = 47700
+        CreditCardCancelled = 47800
+        DebitCardLoaded = 47900
+        DebitCardUnloaded = 48000
+        GenericDebitCardOrdered = 48100
+        GenericDebitCardCancelled = 48200
+        PrimaryCardSwapped = 48300
+        AdditionalCardSwapped = 48400
+        VoidMarquee = 48500
+        RFIDTagAdded = 48600
+        SanctionSkipped = 48700
+        Draft = 48800
+        GeneralJournal = 48900
+        Sanction = 49000
+        BankFees = 49100
+        CommissarySale = 49200
+        Charge = 49300
+        CreditMemo = 49400
+        AdjustmentCredit = 49500
+        AdjustmentDebit = 49600
+        AccountsPayableTransfer = 49700
+        PaperBond = 49800
+        BillingDebit = 49900
+        CreditAdjustment = 50000
+        ttComboFoodOtherCommissary = 50100
+        ttComboFoodCommissary = 50200
+        ttFoodService = 50300
+        ttAdminDeduction = 50400
+        ttReturnRestitution = 50500
+        ttCourtFee = 50600
+        ttCharge = 50700
+        ttCredit = 50800
+        ttPayment = 50900
+        ttRefund = 51000
+        ttClrAdjust = 51100
+        tlTrustFundMassReduction = 51300
+        Deposit_Cash = 51400
+        Deposit_Check = 51500
+        Deposit_Fund7 = 51600
+        Deposit_Money_Order = 51700
+        Deposit_Other = 51800
+        DisburseFundIssued = 51900
+        DisburseFundVoidLastCheck = 52000
+        Release_Debit_Check_Issued = 52100
+        Release_Debit_Check_Issued_VOID = 52101
+        TransferInmateToInmate = 52200
+        TransferInmateToInmateReversed = 52201
+        Status_Change_Status_7_MDOC = 52300
+        Status_Change_Status_7_MDOC_Reversed = 52301
+        Status_Change_Status_1_Accredited_Agent_Release = 52400
+        Status_Change_Status_1_Accredited_Agent_Release_VOID = 52401
+        Status_Change_Released = 52500
+        Status_Change_Released_VOID = 52501
+        FundTransfer = 52600
+        FundTransferReversed = 52601
+        AdjustDebtService = 52700
+        enumDebitAdjustment = 52800
+        CreditSettlementReceipt = 52900
+        DebitCredit = 53000
+        OpeningCollected = 53100
+        ManualAdjustment = 53200
+        CashDiscountGiven = 53300
+        CashDiscountReceived = 53400
+        CashDiscountGiven_POSDebit = 53500
+        CashDiscountReceived_POSDebit = 53600
+        CashDiscountGiven_Undeposited = 53700
+        CashDiscountReceived_Undeposited = 53800
+        CashDiscountGiven_UndepositedPOSDebit = 53900
+        CashDiscountReceived_UndepositedPOSDebit = 54000
+        PartialCancelledPickOrderFromSales = 54100
+        PartialCancelledPickOrderFromSales_VoidEcheck = 54101
+        FullCancelledPickOrderFromSales = 54200
+        FullCancelledPickOrderFromSales_VoidEcheck = 54201
+        CancelledPickOrderFromMO = 54300
+        CancelledPickOrderFromMO_VoidEcheck = 54301
+        FullyCancelledPickOrderFromMO = 54400
+        FullyCancelledPickOrderFromManOrder_VoidEcheck = 54500
+        CancelledPickOrderFromRMA = 54600
+        CancelledPickOrderFromRMA_VoidEcheck = 54601
+        AR = 54700
+        AR_POSDebit = 54800
+        AP = 54900
+        AP_POSDebit = 55000
+        PartialCancelledReceiveOrderFromPurchase = 55100
+        PartialCancelledReceiveOrderFromPurchase_VoidEcheck = 55101
+        CancelOrderReceiveFromRMA = 55200
+        CancelOrderReceiveFromRMA_VoidEcheck = 55201
+        [Return] = 55300
+        CurrencyTransPositive = 55400
+        CurrencyTransNegative = 55500
+        CouponPayment = 55600
+        apCredit = 55700
+        arVendorDisbursement = 55800
+        arRefundManual = 55900
+        arRefund = 56000
+        LedgerAdjustment = 56100
+        LedgerAdjustmentPositive = 56200
+        LedgerAdjustment2 = 56300
+        LedgerAdjustment2Positive = 56400
+        LedgerAdjustment4 = 56500
+        LedgerAdjustment4Positive = 56600
+        arFundIncrease = 56700
+        arFundDecrease = 56800
+        arTransfer = 56900
+        ProcessSingleCashItem = 57000
+        LedgerFinalDisbursement = 57100
+        Waive = 57200
+        DebitOn = 57300
+        DebitOff = 57400
+        UnbillWriteBill = 57500
+        UnWriteBill = 57600
+        WriteBill = 57700
+        rptAcctBal_Adj_Chg = 57800
+        UnWithdraw = 57900
+        UnWithdrawType2 = 58000
+        CloseCheck = 58100
+        CloseCheck2 = 58200
+        UnEmpCheck = 58300
+        UnEmpCheck2 = 58400
+        Adjust = 58500
+        tfr_Spending_Main = 58600
+        Void = 58900
+        Write = 59000
+        WorkReleasePresentationReversal = 59100
+        WorkReleasePresentationVoid = 59200
+        BankTransfer = 59300
+        CashDrawerDeposit = 59400
+        ttRetailCheck = 59500
+        DebitCardTransaction = 59700
+        EFT = 59800
+        tgCash = 59900
+        BankAdjustment = 60000
+        GiftCard = 60200
+        GiftCardVoid = 60201
+        CDSiteTransferSend = 60300
+        CDSiteTransferReceive = 60400
+        CDTransferSend = 60500
+        CDTransferReceive = 60600
+        ReverseCCRefund = 60800
+        ExternalOrderPayment = 60900
+        ExternalOrderPaymentReversed = 60901
+        LockdownRefund = 61000
+        tcAddReserve = 61100
+        inInmateDeposit = 61200
+        outInmateCashStoreDeposit = 61300
+        inArrestFee = 61400
+        inInmateFinTrans = 61500
+        outInmateFinTrans = 61600
+        ttBalanceTransactions = 61700
+        ttCashBalanceTransaction = 61800
+        ttCheckBalanceTransaction = 61900
+        ttDebitBalanceTransactions = 62000
+        Refund = 62100
+        ttESDraw = 62200
+        AssessMoney = 62300
+        SITE_TO_RESTRICTED = 62400
+        PropertyTax = 62500
+        BondReleaseCheck = 62600
+        BondRenewal = 62700
+        CashBond = 62800
+        PropertyBond = 62900
+        InProcessFees = 63000
+        InvoicePayment = 63100
+        InvoiceBill = 63200
+        ReceiptRestitution = 63300
+        ReleaseCheck = 63400
+        AwardFunds_BusinessCharitableContribution = 63500
+        AwardFunds_BusinessCharitableContributionSetoff = 63501
+        AwardFunds_BusinessCharitableContributionClear = 63502
+        AwardFunds_BusinessCharitableContributionClearSetoff = 63503
+        AwardFunds_BusinessCharitableContributionClearTransfer = 63504
+        AwardFunds_BusinessCharitableContributionClearTransferSetoff = 63505
+        TransferOutFunds_Commissary = 63600
+        TransferOutFunds_CommissarySetoff = 63601
+        TransferOutFunds_CommissaryClear = 63602
+        TransferOutFunds_CommissaryClearSetoff = 63603
+        TransferOutFunds_Institutional = 63700
+        TransferOutFunds_InstitutionalSetoff = 63701
+        TransferOutFunds_InstitutionalClear = 63702
+        TransferOutFunds_InstitutionalClearSetoff = 63703
+        IndigentAvailBalance = 90000
+        IndigentClosedBalance = 90100
+        ClosingCreditBal = 90200
+        ClosingDebitBal = 90300
+        DormantAll = 90400
+        DormantHousing = 90500
+        ReopenAll = 90600
+        ReopenHousing = 90700
+        AccountClosed = 90800
+        UpdateInactive = 90900
+        Closing = 91000
+        ResidentChange = 91100
+        BankruptcyClosure = 91200
+        BankruptcyFlagAdjustment = 91300
 
     End Enum
 
@@ -496,6 +796,44 @@ Partial Public Class Transaction
         SalesFees3 = 76
         SalesTaxBill = 77
         TFCorrecTekPayment = 78
+        Recurring = 79
+        CourtCost = 80
+        Fine = 81
+        Restitution = 82
+        TransferSSACombo = 83
+        ResidentWorkerBill = 84
+        InmateOrRestrictionFundToInmateOrRestrictionFund = 85
+        Bill = 86
+        FreewaysFromAmtnt = 87
+        CommissaryFromWork = 88
+        CommissaryFromPhotobook = 89
+        CommissaryFromSanction = 90
+        CommissaryFromDiscipline = 91
+        ATMCardPurchase = 92
+        CreditBondTrans = 93
+        eWithdrawal = 94
+        cRevenue = 95
+        cDisbursement = 96
+        btDoNotHold = 97
+        ftFTRCurBillCurDepOS = 98
+        cdDebitCard = 99
+        Donation = 100
+        Collection = 101
+        ACHCommissionTransfer = 102
+        Purchase = 103
+        GoldPass = 104
+        BookingFeeAdvanceNotice = 105
+        PhoneProductFee = 106
+        DebitCardFee = 107
+        Commissary = 108
+        OutsideExclude = 109
+        OutsideInclude = 110
+        VoidExclude = 111
+        VoidInclude = 112
+        BondNonFinFee = 113
+        Deposit = 114
+        ExternalOrderPayment = 115
+        BondPayback = 116
     End Enum
 
     Public Enum BondTypes
@@ -528,6 +866,9 @@ Partial Public Class Transaction
         InventoryReceipt
         InventoryKitBuild
         VendorReturn
+        DefaultType
+        iatIncBeg
+        iatShrinkage
     End Enum
 
 
@@ -543,12 +884,49 @@ Partial Public Class Transaction
         HoldMoney = 8
         Deposit = 9
         ManualAdjustment = 10
+        EmployerFund = 11
+        Transfer = 12
+        Automatic = 13
+        Charge_fee = 14
+        DebitCardReissueVoid = 15
+        VoidReissueFromBVAdjust = 16
+        BVAdjustCredit = 17
+        BVTransferCredit = 18
+        CheckBalanceDebit = 19
+        WarrantTransfer = 20
+        EnterFundsOnBehalfOfResident = 21
+        Payment = 22
+        eClient = 23
+        Normal = 24
+        ElectronicChk = 25
+        Other = 26
+        AdjustBankAccountCreditOn = 27
+        CashiersCheck = 28
+        GovernmentCheck = 29
+        Money_Added_from_Unclaimed_Property = 30
+        Memo = 31
+        Judgment = 32
+        Balance_from_Bookkeeping = 33
+        TransferNoDetails = 34
     End Enum
 
     Public Enum PayrollType
         ByJobAssignment
         ByUnpaidDaysWorked
         ByJobAssignmentFixedMonth
+        Trays
+        RFDatabase
+        ManualEntry
+        Weekly
+        MonthlyByDay
+        Timesheets
+        BiWeeklyPayment
+        Other
+        Daily
+        Monthly
+        Prisontrak
+        PosseTrakUSM
+        PayPeriod
     End Enum
 
     Public Enum SettlementTypeEnum
@@ -571,12 +949,16 @@ Partial Public Class Transaction
     Public Enum ACHReceiptTypes
         Settlement = 1 'ends in zero
         AchReceipt = 6 'ends in 7
+        achrGiftCard = 2
+        achrDirectDeposit = 3
     End Enum
 
     Public Enum SavingsTransferTypes
         Savings = 2
         SavingsSecondary = 5
         SavingsMedical = 6
+        stESMandatory = 7
+        stESVoluntary = 8
     End Enum
 
     Public Enum TransactionCountTypes

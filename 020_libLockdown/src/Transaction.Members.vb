@@ -407,6 +407,17 @@ Partial Public Class Transaction
     End Function
 
     ''' <summary>
+    ''' The transaction this one voids or reissues (OrigTransactionID), or Nothing.
+    ''' </summary>
+    Public Function DBGetOriginalTransaction() As Transaction
+        If OrigTransactionID <= 0 Then Return Nothing
+        Dim TL As New TransactionList
+        TL.DBFind(True, TransactionList.DBFindEnum.TransactionByID, OrigTransactionID)
+        If TL.Count = 0 Then Return Nothing
+        Return TL.Item(0)
+    End Function
+
+    ''' <summary>
     ''' Hex SHA-256 of the row text, so a reconcile can tell which cleared rows changed.
     ''' </summary>
     Private Function CalculateRowHash(ByVal RowText As String) As String

@@ -465,9 +465,8 @@ Public Class TransactionDetail
     End Property
 
     ''' <summary>
-    ''' Each status is stored in the row as its number, in declaration order from 0 (Unpaid) to 8
-    ''' (CancelledOnRelease). Inserting or reordering members would change the meaning of rows
-    ''' already stored.
+    ''' Each status is stored in the row as its number, in declaration order from 0 (Unpaid) to 13
+    ''' (None). Inserting or reordering members would change the meaning of rows already stored.
     ''' </summary>
     Public Enum BondStatuses
         Unpaid
@@ -479,11 +478,16 @@ Public Class TransactionDetail
         ConvertedToSignature
         BondsmanPay
         CancelledOnRelease
+        Paid
+        Refunded
+        Forfeited
+        Complete
+        None
     End Enum
 
     Public Property BondStatus() As BondStatuses
         Get
-            ' CType does not check the range, so a stored number outside 0 to 8 comes back as an
+            ' CType does not check the range, so a stored number outside 0 to 13 comes back as an
             ' undefined BondStatuses value rather than raising an error.
             Return CType(_row.BondStatus, BondStatuses)
         End Get

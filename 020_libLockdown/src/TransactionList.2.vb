@@ -155,6 +155,14 @@ Partial Public Class TransactionList
                     .DBSelectQuery(ClearRecords, _ds, CType(adapter, SqlDataAdapter), Top)
 
 
+                Case TransactionList.DBFindEnum.FindByPrimaryIDNotVoided
+                    ' The entity's most recent live transactions, newest first.
+                    .AddSelectParameter("PrimaryEntityID", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
+                    .AddSelectParameter("IsVoided", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None)
+                    .AddSelectParameter("DatePosted", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Descending)
+
+                    .DBSelectQuery(ClearRecords, _ds, CType(adapter, SqlDataAdapter), Top)
+
                 Case Else
                     ' Records have already been cleared by this point when ClearRecords is
                     ' True.

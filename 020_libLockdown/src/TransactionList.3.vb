@@ -98,6 +98,10 @@ Partial Public Class TransactionList
         Return DBFindV2(ClearRecords, Type, Value, Nothing, Nothing, Nothing)
     End Function
 
+    Public Overloads Function DBFind(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, ByVal Value1 As Object, ByVal Value2 As Object)
+        DBFindV2(ClearRecords, Type, Value1, Value2, Nothing, Nothing)
+    End Function
+
     Public Overloads Function DBFind(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, ByVal Value1 As Object, ByVal Value2 As Object, ByVal Value3 As Object)
         DBFindV2(ClearRecords, Type, Value1, Value2, Value3, Nothing)
     End Function

@@ -664,8 +664,31 @@ Partial Public Class TransactionList
                     .AddSelectParameter("DatePosted", Value3, ParamTestEnum.GreaterThanOrEqual)
                     .AddSelectParameter("DatePosted", Value4, ParamTestEnum.LessThanOrEqual)
                     .DBSelectQuery(ClearRecords, _ds, Adapter)
+                Case DBFindEnum.LoadActiveValidTransactionsForSite
+                    ' The fund's live transactions, on either side, posted from Value2 to Value3.
+                    .AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                    .AddSelectParameter("PrimaryEntityID", Value1, , , , 1)
+                    .AddSelectParameter("SecEntityID", Value1, , , , 1)
+                    .AddSelectParameter("IsVoided", 0)
+                    .AddSelectParameter("DatePosted", Value2, ParamTestEnum.GreaterThanOrEqual)
+                    .AddSelectParameter("DatePosted", Value3, ParamTestEnum.LessThanOrEqual)
+                    .DBSelectQuery(ClearRecords, _ds, Adapter)
+
+                Case DBFindEnum.DebtsByDateRange
+                    ' Resident debt handed to the collection agency, posted from Value2 to Value3.
+                    ' Callers that stage the dates through the longer overload pass zeros here.
+                    .AddSelectParameter("TransactionType", Transaction.TransactionType.ResidentDebtTransfer)
+                    .AddSelectParameter("IsVoided", 0)
+                    If TypeOf Value2 Is Date Then .AddSelectParameter("DatePosted", Value2, ParamTestEnum.GreaterThanOrEqual)
+                    If TypeOf Value3 Is Date Then .AddSelectParameter("DatePosted", Value3, ParamTestEnum.LessThanOrEqual)
+                    .DBSelectQuery(ClearRecords, _ds, Adapter)
+
                 ' Types with one value go to DBFindSingle. If ClearRecords was True, the collection
                 ' has already been emptied by the time an unknown type throws.
+                Case DBFindEnum.PeriodCloses
+                    .AddSelectParameter("TransactionType", Transaction.TransactionType.PeriodClose)
+                    .DBSelectQuery(ClearRecords, _ds, Adapter)
+
                 Case Else
                     If Not DBFindSingle(ClearRecords, Type, Value1, Adapter) Then Throw New Exception("Unhandled Multiple Parameter Database Query")
             End Select

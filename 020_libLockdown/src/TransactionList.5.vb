@@ -403,7 +403,7 @@ Partial Public Class TransactionList
     ''' GiftCards and FundCreditsExcludeGCs split bills on whether the primary entity is the gift
     ''' card entity, matching EntID against SecEntityID. Unknown types throw.
     ''' </summary>
-    Public Function SumClearAmountByEntityID(ByVal Type As SumEnum, ByVal EntID As Integer, ByVal StartDate As Date, ByVal EndDate As Date, ByVal Transactions As TransactionList) As Integer
+    Public Function SumClearAmountByEntityID(ByVal Type As SumEnum, ByVal EntID As Integer, ByVal StartDate As Date, ByVal EndDate As Date, Optional ByVal Transactions As TransactionList = Nothing) As Integer
         Dim intTemp As Integer = 0
         Dim trans As Transaction
 

@@ -4,7 +4,7 @@ Partial Public Class TransactionList
     Inherits TableCollectionBase(Of Transaction)
 
     ''' <summary>
-    ''' Every member has an explicit number, contiguous from 0 to 368. A new member should take 369.
+    ''' Every member has an explicit number, contiguous from 0 to 448. A new member should take 449.
     ''' Reusing a number would make two names equal as values, and Select Case would then treat them
     ''' as one.
     ''' </summary>
@@ -378,6 +378,86 @@ Partial Public Class TransactionList
         BillsByBillTypeAndEntityID = 366
         BillsByBillTypeAndSecEntityID = 367
         BondsByGuid = 368
+        ACHByBankAccountID = 369
+        AdvancedFilter = 370
+        AllAgenciesAllCollections = 371
+        AllDebitsFromTransaction = 372
+        BankAccountForfeitures = 373
+        ByBillTypeDate = 374
+        ByBondPaymentDate = 375
+        ByCashDrawerID = 376
+        ByCheckTransactionID = 377
+        ByIDReversable = 378
+        ByPaymentType = 379
+        CNPTallyReportAccountTrans = 380
+        CheckRemitTransID = 381
+        DBFind_BulkReceiptPrint_Detail = 382
+        DBFind_ViewForfiedTransactions_AN = 383
+        DebtWriteoffReport = 384
+        DebtsByDateRange = 385
+        DebtsNoTransfer = 386
+        DenialsForITR = 387
+        DepositTransactionsByParentEntityToBeRanned = 388
+        DetailReturningCheckTransID = 389
+        DisbursementsByFund = 390
+        DisbursementsByFundPostDate = 391
+        ExportedDebtFirst = 392
+        FindAgainstCombo = 393
+        FindBondAddsByParentTransactionID = 394
+        FindByBothDatesAndSecEntityID = 395
+        FindByMajor = 396
+        FindByMajorMinorType = 397
+        FindByNotClearedBySecondary = 398
+        FindByOutstandingNotSigned = 399
+        FindByParentTransactions = 400
+        FindByPrimaryIDNotVoided = 401
+        FindBySettlementID = 402
+        FindBySourceBatchingNumber = 403
+        FindLastFirstComm = 404
+        FindWorkReleasePaymentDeductionVoids = 405
+        FindWorkReleasePaymentDeductions = 406
+        Find_BanksByEntityIDFundNumberUserIDCreated = 407
+        Find_LinkedBondTransactions = 408
+        Find_TransactionsAwaitingApproval = 409
+        GetAllCreditsByReceiptFundID = 410
+        GetAllFromAccountsPayableTransfers = 411
+        GetByEntityGridQuery = 412
+        GetTransactionForFinEntityFromBondReleaseDate = 413
+        InvoiceNumber_or_DateRange_or_MinAge = 414
+        LedgerAndChecknum = 415
+        LinkedTransactionID = 416
+        LoadActiveValidTransactionsForSite = 417
+        PPLockdownCashDrawer = 418
+        PPNoNegative = 419
+        PPUnsent = 420
+        PayableExport = 421
+        ReceivedByFund = 422
+        RegisterChecks_RecUC = 423
+        ReversalRefPK = 424
+        SidFromEntity = 425
+        SrchGroupID = 426
+        TransBankDeposit = 427
+        TransBankDisburseAll = 428
+        TransactionIDPlus = 429
+        TransactionsByTypeEntityDate = 430
+        WesternUnionOrWebTransfersToConfirm = 431
+        WithdrawlsToDrawer = 432
+        bycTransID = 433
+        dbTransactionID = 434
+        dbfBillingInPeriod = 435
+        dbfCashDrawerSettlementReceipt = 436
+        dbfCollectionsInPeriod = 437
+        dbfDepositsInPeriod = 438
+        dbfFindTransfersBy = 439
+        dbfResidentDebtBillingInPeriod = 440
+        dbfUnclearedLongIDAndTransactionType = 441
+        dbfindFromInvoiceSaleEntity = 442
+        eLoadCollectingTransactionsForEntity = 443
+        eSubTransIDClosingTransaction = 444
+        eSubTransIDOffsetTransaction = 445
+        fnProcessorReference = 446
+        ftLoadByPurchaseID = 447
+        ftLoadUnsentCredits = 448
     End Enum
 
     ''' <summary>

@@ -6,7 +6,9 @@ Partial Public Class TransactionList
     ''' <summary>
     ''' The one-value searches the posting, void and bill code of Transaction run (by ID, by
     ''' parent, by original, the bills, payments, credits, holds and inventory items hanging off a
-    ''' transaction). DBFindV2 hands every type it has no branch for to this function; it returns
+    ''' transaction), and the one-value searches of the screens, reports and services (by entity,
+    ''' by ID list, open items, positive-pay checks; searches over a period get their dates staged
+    ''' by the longer DBFind overloads). DBFindV2 hands every type it has no branch for to this function; it returns
     ''' False for a type it does not know either. Value is the ID named by the type (for
     ''' ReissuesForTransaction, the transaction itself; for BackOrdersActiveBeforeDateAsc, a date).
     ''' </summary>
@@ -43,6 +45,13 @@ Partial Public Class TransactionList
             Case DBFindEnum.HoldReleaseForHoldTransaction : ItemType = Transaction.TransactionType.HeldFundsRelease
             Case DBFindEnum.MoneyCountsForDepositID : ByField = "DepositID" : ItemType = Transaction.TransactionType.MoneyCount
             Case DBFindEnum.CheckByNumber : ByField = "CheckNumber" : ItemType = Transaction.TransactionType.Check
+
+            Case DBFindEnum.UnreleasedHolds
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.HeldFundsXFER)
+                db.AddSelectParameter("IsCleared", 0)
+                db.AddSelectParameter("IsVoided", 0)
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
 
             Case DBFindEnum.UnreleasedHoldsByParentTransactionID
                 db.AddSelectParameter("ParentTransactionID", Value)
@@ -91,13 +100,201 @@ Partial Public Class TransactionList
                 db.DBSelectQuery(ClearRecords, _ds, Adapter)
                 Return True
 
+            Case DBFindEnum.TransactionByGUIDReference : ByField = "GUIDReference"
+            Case DBFindEnum.InvoiceTransByInvoiceID : ByField = "InvoiceID"
+            Case DBFindEnum.CashDrawerTransactionsByDrawer : ByField = "CashDrawerID"
+            Case DBFindEnum.TransactionsByJobAssignmentID : ByField = "JobAssignmentID"
+            Case DBFindEnum.ByProductID_ALL : ByField = "ProductID"
+            Case DBFindEnum.ByEntityID_Primary : ByField = "PrimaryEntityID"
+            Case DBFindEnum.ByEntityID_Secondary : ByField = "SecEntityID"
+            Case DBFindEnum.TransBankDeposit : ByField = "DepositID"
+            Case DBFindEnum.BondsByEntityID : ByField = "PrimaryEntityID" : ItemType = Transaction.TransactionType.Bond
+            Case DBFindEnum.AllChecksByBankAccountID : ByField = "BankAccountID" : ItemType = Transaction.TransactionType.Check
+            Case DBFindEnum.MoneyCountsByBankAccountID : ByField = "BankAccountID" : ItemType = Transaction.TransactionType.MoneyCount
+            Case DBFindEnum.ByBillTypeDate, DBFindEnum.BillsByBillType : ByField = "AddType" : ItemType = Transaction.TransactionType.Bill
+            ' A fund's billing and collections: the fund is the secondary entity of the bills it is
+            ' owed and of the payments made on them. The period, bank accounts and tag come from the
+            ' longer DBFind overload.
+            Case DBFindEnum.dbfBillingInPeriod : ByField = "SecEntityID" : ItemType = Transaction.TransactionType.Bill
+            Case DBFindEnum.dbfCollectionsInPeriod : ByField = "SecEntityID" : ItemType = Transaction.TransactionType.BillPayment
+
+            Case DBFindEnum.TransactionIDInList, DBFindEnum.TransactionsByParentTransactionIDList, DBFindEnum.InvoiceTransByInvoiceIDList
+                ' Value is a comma-separated ID list, with or without its parentheses.
+                Dim IDList As String = CStr(Value).Trim
+                If Not IDList.StartsWith("(") Then IDList = "(" & IDList & ")"
+                Select Case Type
+                    Case DBFindEnum.TransactionIDInList : db.AddSelectParameter("TransactionID", IDList, ParamTestEnum.InList)
+                    Case DBFindEnum.TransactionsByParentTransactionIDList : db.AddSelectParameter("ParentTransactionID", IDList, ParamTestEnum.InList)
+                    Case DBFindEnum.InvoiceTransByInvoiceIDList : db.AddSelectParameter("InvoiceID", IDList, ParamTestEnum.InList)
+                End Select
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
+
+            Case DBFindEnum.ByEntityID_ALL
+                ' The entity may stand on either side of the transaction.
+                db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                db.AddSelectParameter("PrimaryEntityID", Value, ParamTestEnum.Equal, OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("SecEntityID", Value, ParamTestEnum.Equal, OrderCriteriaEnum.None, False, 1)
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
+
+            Case DBFindEnum.UnclearedChecksNoVoids, DBFindEnum.dbfUnclearedLongIDAndTransactionType, DBFindEnum.UnclearedBillsByEntityID, DBFindEnum.ActiveBillsByEntity, DBFindEnum.UnreleasedHoldsByEntityID, DBFindEnum.BondsActiveByEntityID
+                ' Open items: neither cleared nor voided. The check searches take the dates the
+                ' longer DBFind overloads stage; the others are one entity's open items.
+                Select Case Type
+                    Case DBFindEnum.UnclearedChecksNoVoids
+                        db.AddSelectParameter("TransactionType", Transaction.TransactionType.Check)
+                    Case DBFindEnum.dbfUnclearedLongIDAndTransactionType
+                        db.AddSelectParameter("TransactionType", Transaction.TransactionType.Check)
+                        db.AddSelectParameter("BankAccountID", Value)
+                    Case DBFindEnum.UnreleasedHoldsByEntityID
+                        db.AddSelectParameter("TransactionType", Transaction.TransactionType.HeldFundsXFER)
+                        db.AddSelectParameter("PrimaryEntityID", Value)
+                    Case DBFindEnum.BondsActiveByEntityID
+                        db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bond)
+                        db.AddSelectParameter("PrimaryEntityID", Value)
+                    Case Else
+                        db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bill)
+                        db.AddSelectParameter("PrimaryEntityID", Value)
+                End Select
+                db.AddSelectParameter("IsCleared", 0)
+                db.AddSelectParameter("IsVoided", 0)
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
+
+            Case DBFindEnum.AllChecks, DBFindEnum.MoneyCounts, DBFindEnum.CustomerInvoicesAllPosted, DBFindEnum.AllTransactions, DBFindEnum.TransactionsByTypeEntityDate, DBFindEnum.ByBondPaymentDate
+                ' Searches over a period: the date bounds (and user, if any) are staged by the
+                ' DBFind overload the caller used, and Value is 0 or a transaction type.
+                Select Case Type
+                    Case DBFindEnum.AllChecks : db.AddSelectParameter("TransactionType", Transaction.TransactionType.Check)
+                    Case DBFindEnum.MoneyCounts : db.AddSelectParameter("TransactionType", Transaction.TransactionType.MoneyCount)
+                    Case DBFindEnum.CustomerInvoicesAllPosted
+                        db.AddSelectParameter("TransactionType", Transaction.TransactionType.CustomerInvoice)
+                        db.AddSelectParameter("IsPosted", 1)
+                    Case DBFindEnum.ByBondPaymentDate
+                        db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bill)
+                        db.AddSelectParameter("AddType", Transaction.BillTypeEnum.Bond)
+                        db.AddSelectParameter("IsVoided", 0)
+                    Case DBFindEnum.TransactionsByTypeEntityDate
+                        ' A type of 0 selects every type.
+                        If Value IsNot Nothing AndAlso CLng(Value) <> 0 Then db.AddSelectParameter("TransactionType", Value)
+                End Select
+                db.AddSelectParameter("TransactionID", 0, ParamTestEnum.GreaterThan)
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
+
+            Case DBFindEnum.CustomerInvoicesByEntityIDActivePosted
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.CustomerInvoice)
+                db.AddSelectParameter("PrimaryEntityID", Value)
+                db.AddSelectParameter("IsPosted", 1)
+                db.AddSelectParameter("IsVoided", 0)
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
+
+            Case DBFindEnum.PPLockdownCashDrawer, DBFindEnum.PPUnsent, DBFindEnum.PPNoNegative
+                ' Checks, check voids and reissues that no positive-pay file has carried yet; each
+                ' exporter sets TransactionDetails.IsExported as it writes a check. The cash drawer
+                ' search takes the drawer's bank account; the others take the staged dates.
+                db.AddJoinParameter("Transactions.TransactionID", "TransactionDetails.TransactionID")
+                db.AddSelectParameter("TransactionType", "(" & CInt(Transaction.TransactionType.Check) & "," & CInt(Transaction.TransactionType.CheckVoid) & "," & CInt(Transaction.TransactionType.CheckReissue) & ")", ParamTestEnum.InList)
+                db.AddSelectParameter("TransactionDetails.IsExported", 0)
+                If Type = DBFindEnum.PPLockdownCashDrawer Then db.AddSelectParameter("BankAccountID", Value)
+                If Type = DBFindEnum.PPNoNegative Then db.AddSelectParameter("WriteAmount", 0, ParamTestEnum.GreaterThanOrEqual)
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
+
+            Case DBFindEnum.LinkedTransactionID, DBFindEnum.BillPaymentsByPaymentPlanID
+                ' Found through their details: the refunds of a bond, the payments of a plan.
+                db.AddJoinParameter("Transactions.TransactionID", "TransactionDetails.TransactionID")
+                If Type = DBFindEnum.LinkedTransactionID Then
+                    db.AddSelectParameter("TransactionDetails.RefundedBondID", Value)
+                Else
+                    db.AddSelectParameter("TransactionDetails.PaymentPlanID", Value)
+                End If
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
+
+            Case DBFindEnum.TransactionIDPlus
+                ' The first transaction after the given one.
+                db.AddSelectParameter("TransactionID", Value, ParamTestEnum.GreaterThan, OrderCriteriaEnum.Ascending)
+                db.DBSelectQuery(ClearRecords, _ds, Adapter, 1, False)
+                Return True
+
+            Case DBFindEnum.ByCreditOrigTransID : ByField = "CreditOrigTransID"
+            Case DBFindEnum.ACHByBankAccountID : ByField = "BankAccountID" : ItemType = Transaction.TransactionType.ACH
+            Case DBFindEnum.ComboTransactionsByComboType : ByField = "AddType" : ItemType = Transaction.TransactionType.ComboTransaction
+            Case DBFindEnum.BondsByGuid : ByField = "GUIDReference" : ItemType = Transaction.TransactionType.Bond
+            Case DBFindEnum.BankInterestDistributionForBankAccountID : ByField = "BankAccountID" : ItemType = Transaction.TransactionType.BankInterest
+            Case DBFindEnum.CustomerInvoicesPostedByEntityID
+                db.AddSelectParameter("PrimaryEntityID", Value)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.CustomerInvoice)
+                db.AddSelectParameter("IsPosted", 1)
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
+
+            Case DBFindEnum.PurchaseOrdersActive, DBFindEnum.InventoryAdjustmentsAll, DBFindEnum.Payrolls, DBFindEnum.CustInvoiceTransactionsActivePosted
+                ' All items of one kind; Value is unused (callers pass 0), and dates come from the
+                ' longer overloads when given.
+                Select Case Type
+                    Case DBFindEnum.PurchaseOrdersActive
+                        db.AddSelectParameter("TransactionType", Transaction.TransactionType.PurchaseOrder)
+                        db.AddSelectParameter("IsCleared", 0)
+                        db.AddSelectParameter("IsVoided", 0)
+                    Case DBFindEnum.InventoryAdjustmentsAll
+                        db.AddSelectParameter("TransactionType", Transaction.TransactionType.InventoryAdjust)
+                    Case DBFindEnum.Payrolls
+                        db.AddSelectParameter("TransactionType", Transaction.TransactionType.Payroll)
+                    Case DBFindEnum.CustInvoiceTransactionsActivePosted
+                        db.AddSelectParameter("TransactionType", Transaction.TransactionType.CustomerInvoice)
+                        db.AddSelectParameter("IsPosted", 1)
+                        db.AddSelectParameter("IsVoided", 0)
+                End Select
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
+
+            Case DBFindEnum.BondsRecentlyCancelledByEntityID
+                ' The entity's live bond cancellations, newest first.
+                db.AddSelectParameter("PrimaryEntityID", Value)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.BondCancel)
+                db.AddSelectParameter("IsVoided", 0)
+                db.AddSelectParameter("DatePosted", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Descending)
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
+
+            Case DBFindEnum.BondRefundChecksByBondEntityID
+                ' Refund checks carry the refunded bond in their detail.
+                db.AddJoinParameter("Transactions.TransactionID", "TransactionDetails.TransactionID")
+                db.AddSelectParameter("PrimaryEntityID", Value)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Check)
+                db.AddSelectParameter("TransactionDetails.RefundedBondID", 0, ParamTestEnum.GreaterThan)
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
+
+            Case DBFindEnum.BondsPaidUnswept
+                ' Paid (cleared) bonds whose detail names no disbursing check yet.
+                db.AddJoinParameter("Transactions.TransactionID", "TransactionDetails.TransactionID")
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bond)
+                db.AddSelectParameter("IsCleared", 1)
+                db.AddSelectParameter("IsVoided", 0)
+                db.AddSelectParameter("TransactionDetails.DisburseTransactionID", 0)
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
+
+            Case DBFindEnum.BondSweepChecks
+                ' Checks named as the disbursing transaction in some bond's detail.
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Check)
+                db.AddSelectParameter(" TransactionID IN (SELECT TransactionDetails.DisburseTransactionID FROM Transactions Bonds, TransactionDetails WHERE Bonds.TransactionID = TransactionDetails.TransactionID AND Bonds.TransactionType = " & CInt(Transaction.TransactionType.Bond) & ")", 0, ParamTestEnum.Passthrough)
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
+
             Case Else
                 Return False
         End Select
 
         db.AddSelectParameter(ByField, Value)
         If ItemType <> 0 Then db.AddSelectParameter("TransactionType", ItemType)
-        If BillType >= 0 Then db.AddSelectParameter("BillType", BillType)
+        ' A bill's type is stored in the AddType column.
+        If BillType >= 0 Then db.AddSelectParameter("AddType", BillType)
         If LiveOnly Then db.AddSelectParameter("IsVoided", 0)
         db.DBSelectQuery(ClearRecords, _ds, Adapter)
         Return True

@@ -152,6 +152,42 @@ Partial Public Class UserOptions
             _Registry.SaveSettingDB("GoldenEagleInterfaceEnabled", value.ToString(), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
         End Set
     End Property
+    Public Property IberiaLANDAVELImport(Optional ControlName As String = "") As Boolean
+        Get
+            If ControlName.Length > 0 Then ControlHash.Add(ControlName, "IberiaLANDAVELImport")
+            Return CBool(_Registry.GetSettingDB("IberiaLANDAVELImport", "False", GlobalSettings.Database, True, False))
+        End Get
+        Set(value As Boolean)
+            _Registry.SaveSettingDB("IberiaLANDAVELImport", value.ToString(), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
+        End Set
+    End Property
+    Public Property DentonInterfaceEnabled(Optional ControlName As String = "") As Boolean
+        Get
+            If ControlName.Length > 0 Then ControlHash.Add(ControlName, "DentonInterfaceEnabled")
+            Return CBool(_Registry.GetSettingDB("DentonInterfaceEnabled", "False", GlobalSettings.Database, True, False))
+        End Get
+        Set(value As Boolean)
+            _Registry.SaveSettingDB("DentonInterfaceEnabled", value.ToString(), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
+        End Set
+    End Property
+    Public Property PortsmouthOSSIInterfaceEnabled(Optional ControlName As String = "") As Boolean
+        Get
+            If ControlName.Length > 0 Then ControlHash.Add(ControlName, "PortsmouthOSSIInterfaceEnabled")
+            Return CBool(_Registry.GetSettingDB("PortsmouthOSSIInterfaceEnabled", "False", GlobalSettings.Database, True, False))
+        End Get
+        Set(value As Boolean)
+            _Registry.SaveSettingDB("PortsmouthOSSIInterfaceEnabled", value.ToString(), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
+        End Set
+    End Property
+    Public Property NorthLasVegasInterfacesEnabled(Optional ControlName As String = "") As Boolean
+        Get
+            If ControlName.Length > 0 Then ControlHash.Add(ControlName, "NorthLasVegasInterfacesEnabled")
+            Return CBool(_Registry.GetSettingDB("NorthLasVegasInterfacesEnabled", "False", GlobalSettings.Database, True, False))
+        End Get
+        Set(value As Boolean)
+            _Registry.SaveSettingDB("NorthLasVegasInterfacesEnabled", value.ToString(), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
+        End Set
+    End Property
     Public Property SwapGoldenEagleIDs(Optional ControlName As String = "") As Boolean
         Get
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, "SwapGoldenEagleIDs")

@@ -10,6 +10,21 @@ Partial Public Class UserOptions
 
 #Region "Public Variables/Classes"
 
+    ''' <summary>
+    ''' Values of the options set through number fields on the options screen.
+    ''' </summary>
+    Public Class GUIOptions
+        ''' <summary>
+        ''' PullSheetLocationFilter: how many location parts group the pull sheet (1, the default,
+        ''' groups by Location1 alone).
+        ''' </summary>
+        Public Enum PullSheetLocationType
+            First2 = 2
+            First3 = 3
+            First4 = 4
+        End Enum
+    End Class
+
 #End Region
 
 #Region "Public Properties - User Options"

@@ -36,6 +36,8 @@ Public Class VendingLocationList
         AllActiveOnsite
         AllOffsite
         AllOnsite
+        ShowWarehouseLocations
+        ShowDriverLocations
     End Enum
 
     Public Function DBFind(ClearRecords As Boolean, DBFindType As DBFindEnum, Value As Object)

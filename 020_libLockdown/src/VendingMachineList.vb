@@ -59,6 +59,7 @@ Public Class VendingMachineList
         AllActive
         ActiveByPricelistID
         All
+        dbfTerminalSerialNum
     End Enum
 
     ''' <summary>

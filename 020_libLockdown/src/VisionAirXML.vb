@@ -248,7 +248,7 @@ Public Class VisionAirXML
                 If (ent.Location1.Trim & ent.Location2.Trim & ent.Location3.Trim & ent.Location4.Trim).Length = 0 Then
                     If GlobalSettings.UserOptions.DSIReleaseOnNoHousing() Then
                         If ent.BookInDate.AddDays(1) <= Now Then
-                            ent.ReleaseEntity(FinancialEntity.ResidentReleaseType.DetentionFacilityRelease)
+                            ent.ReleaseResidentOrig(FinancialEntity.ResidentReleaseType.DetentionFacilityRelease)
                         End If
                     End If
                 End If

@@ -32,6 +32,34 @@ Public Class WVCalrevelInterface
         Withdrawal
     End Enum
 
+    ''' <summary>
+    ''' The fund that purchases are billed to and refunds are billed from; when it is not set, the
+    ''' site's default sale fund.
+    ''' </summary>
+    Public Property BillingFund As FinancialEntity
+
+    Private Function SaleFund() As FinancialEntity
+        If BillingFund IsNot Nothing Then Return BillingFund
+        Return GlobalSettings.SiteFunds.Find(GlobalSettings.UserOptions.DefaultSaleEntityID)
+    End Function
+
+    ''' <summary>
+    ''' Writes the residents to FileName, one line each in the import's field form: the resident ID
+    ''' and entity ID that the vendor's lines carry back, then the name and whether the resident is
+    ''' active, each in double quotes and separated by commas.
+    ''' </summary>
+    Public Sub Export(ByVal Residents As FinancialEntityList)
+        For Each Resident As FinancialEntity In Residents
+            _FileContents.Append(String.Join(",", New String() {Quote(Resident.ResidentIDString), Quote(Resident.EntityID.ToString), Quote(Resident.LastName), Quote(Resident.FirstName), Quote(Resident.MiddleName), Quote(If(Resident.IsActive, "T", "F"))}))
+            _FileContents.Append(vbCrLf)
+        Next
+        ExportFile()
+    End Sub
+
+    Private Shared Function Quote(ByVal Value As String) As String
+        Return """" & If(Value, "").Replace("""", "'") & """"
+    End Function
+
     Protected Overrides Function ProcessImportLine(Line As String, LineNumber As Integer) As String
         Dim db As Database = GlobalSettings.Database
         Dim TrUndo As TransactionList
@@ -60,15 +88,15 @@ Public Class WVCalrevelInterface
                 If ImportLine.TransactionType = WVTransType.Deposit Then
                     Resident.CashReceipt(db, Nothing, ImportLine.Amount, ImportLine.Description, Transaction.AddTypeEnum.Cash, DateNow, DateNow, ImportLine.KCNTransactionNumber)
                 ElseIf ImportLine.TransactionType = WVTransType.Purchase Then
-                    DefaultReturnFund = GlobalSettings.SiteFunds.Find(GlobalSettings.UserOptions.DefaultSaleEntityID)
-                    Resident.BillInternal(Nothing, DefaultReturnFund.DBKey, ImportLine.Amount, ImportLine.Description, Transaction.BillTypeEnum.SalesFees, 0, 0, DateNow, DateNow, ImportLine.KCNTransactionNumber)
+                    DefaultReturnFund = SaleFund()
+                    Resident.BillInternal(Nothing, DefaultReturnFund, ImportLine.Amount, ImportLine.Description, Transaction.BillTypeEnum.SalesFees, 0, 0, DateNow, DateNow, ImportLine.KCNTransactionNumber)
                 ElseIf ImportLine.TransactionType = WVTransType.Refund Then
-                    DefaultReturnFund = GlobalSettings.SiteFunds.Find(GlobalSettings.UserOptions.DefaultSaleEntityID)
+                    DefaultReturnFund = SaleFund()
 
                     ' The refund is billed from the sale fund to the resident, so the amount is
                     ' made positive whatever its sign in the file.
                     ImportLine.Amount = Math.Abs(ImportLine.Amount)
-                    DefaultReturnFund.BillInternal(Nothing, Resident.DBKey, ImportLine.Amount, ImportLine.Description, Transaction.BillTypeEnum.SalesFees, GlobalSettings.CashDrawer.BankAccountID, 0, DateNow, DateNow, ImportLine.KCNTransactionNumber)
+                    DefaultReturnFund.BillInternal(Nothing, Resident, ImportLine.Amount, ImportLine.Description, Transaction.BillTypeEnum.SalesFees, GlobalSettings.CashDrawer.BankAccountID, 0, DateNow, DateNow, ImportLine.KCNTransactionNumber)
                 ElseIf ImportLine.TransactionType = WVTransType.Withdrawal Then
                     ' From IBM Sheet - Deposit / Withdrawal rarely encountered with no policy change, thus, no handling requirement during while implementing project
                     Resident.CashDisbursement(db, Nothing, ImportLine.Amount, ImportLine.Description, True, DateNow, DateNow, ImportLine.KCNTransactionNumber)

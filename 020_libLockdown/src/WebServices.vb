@@ -611,6 +611,64 @@ Public Class WebServices
     End If
   End Function
 
+  ''' <summary>
+  ''' Sends the file to the transfer service for the site given: files leaving the site go to its
+  ''' FromSite folder, UploadToSite files to its ToSite folder. Failures come back as the result, with
+  ''' the server's message in ErrorMessage.
+  ''' </summary>
+  Public Function UploadFile(ByVal FileName As String, ByVal SiteCode As String, ByVal Type As FileTransferType, ByRef ErrorMessage As String) As TransferReturn
+    If String.IsNullOrEmpty(FileName) OrElse Not System.IO.File.Exists(FileName) Then
+      ErrorMessage = "File not found: " & FileName
+      Return TransferReturn.BadFileName
+    End If
+    Dim Content() As Byte = System.IO.File.ReadAllBytes(FileName)
+
+    If _FileTransferMethod = FileTransferMethodEnum.LOFTS Then
+      Dim FileTransfer As New FileTransferWSProxy.FileTransferMgmtWS
+      Dim UFReq As New FileTransferWSProxy.UploadFileRequest
+      Dim UFResp As FileTransferWSProxy.UploadFileResponse
+
+      UFReq.WarehouseCode = _WarehouseCode
+      UFReq.WarehousePassword = _WarehousePassword
+      UFReq.SiteCode = SiteCode
+      UFReq.SitePassword = _SitePassword
+      UFReq.Filename = System.IO.Path.GetFileName(FileName)
+      UFReq.Content = Content
+      UFReq.DestFolder = If(Type = FileTransferType.UploadToSite, FileTransferWSProxy.DestFolderType.ToSite, FileTransferWSProxy.DestFolderType.FromSite)
+
+      Try
+        FileTransfer.Url = _WSEndpoint
+        FileTransfer.Proxy = ProxySettings()
+        UFResp = FileTransfer.UploadFile(UFReq)
+      Finally
+        FileTransfer.Dispose()
+      End Try
+
+      If UFResp Is Nothing Then Return TransferReturn.NoServerResponse
+      If UFResp.Acknowledge = FileTransferWSProxy.AcknowledgeType.Failure Then
+        ErrorMessage = UFResp.Message
+        Return TransferReturn.GenericError
+      End If
+      Return TransferReturn.Success
+    ElseIf _FileTransferMethod = FileTransferMethodEnum.Webservice Then
+      Dim FileTransfer As ILockdownTransferSvc = GetLockdownTransfer(_LockdownTransferEndpoint, _AccessToken, _MyEmailCode)
+      Dim UFReq As New LockdownTransfer.UploadFileRequest
+
+      UFReq.WarehouseCode = _WarehouseCode
+      UFReq.SiteCode = SiteCode
+      UFReq.Filename = System.IO.Path.GetFileName(FileName)
+      UFReq.DestFolder = If(Type = FileTransferType.UploadToSite, LockdownTransfer.DestFolderType.ToSite, LockdownTransfer.DestFolderType.FromSite)
+
+      Dim UFResp As ILockdownTransferwsAuthenticatedResponse = FileTransfer.FTUploadFileTranserFile(New System.IO.MemoryStream(Content), UFReq)
+      If Not UFResp.Success Then
+        ErrorMessage = UFResp.Message
+        Return TransferReturn.GenericError
+      End If
+      Return TransferReturn.Success
+    End If
+    Return TransferReturn.GenericError
+  End Function
+
   Public Enum FileTransferType
 
     DownloadOrders

@@ -141,6 +141,7 @@ Public Class WorkSignoutsList
         ByEntityID = 3
         ByEntityIDUnpaid = 4
         ByBillTransactionID = 5
+        dbfindByDateRange
     End Enum
 
     Public Enum DBDeleteEnum

@@ -112,9 +112,9 @@ Public Class ZenbemexFRPImport
 
                 End If
                 If _FinancialEntity IsNot Nothing AndAlso BankAccount IsNot Nothing AndAlso _Tag IsNot Nothing Then
-                    ' The bill starts on the first of the current month and repeats monthly for 60
-                    ' years. The amount and the debt balance are both in cents.
-                    _FinancialEntity.AutoTransaction(BankAccount, lineh.minAmount, , "FRP Debt #" & lineh.DebtNumber & " Case#" & lineh.CaseNumber, Transaction.TransactionType.Bill, New Date(Date.Now.Year, Date.Now.Month, 1), Date.Now.AddYears(60), DayOfWeek.Sunday, AutoTransaction.PeriodTypeEnum.Monthly, _Tag.TagID, lineh.DebtBalance)
+                    ' The bill starts on the first of the current month and repeats monthly until
+                    ' the debt balance is billed. The amount and the debt balance are both in cents.
+                    _FinancialEntity.AutoTransaction(BankAccount, lineh.minAmount, False, "FRP Debt #" & lineh.DebtNumber & " Case#" & lineh.CaseNumber, Transaction.TransactionType.Bill, New Date(Date.Now.Year, Date.Now.Month, 1), Date.Now.AddYears(60), DayOfWeek.Sunday, AutoTransaction.PeriodTypeEnum.Monthly, _Tag.TagID, lineh.DebtBalance, AutoTransaction.ProcessingMethods.ByTotalAmount)
                     ' The debt is recorded only after its bill is created, so a line that throws
                     ' is not counted as handled.
                     _DebtHash.Add(lineh.DebtNumber, 1)

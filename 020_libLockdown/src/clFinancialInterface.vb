@@ -316,6 +316,7 @@ Public Class FinancialInterfaceList
         ByGUIDInList
         ByTransactionIDAndType
         ByEntityID
+        ByType
     End Enum
 
     Public Enum DBFindListEnum As Integer
@@ -374,6 +375,8 @@ Public Class FinancialInterfaceList
                 db.AddSelectParameter("Guid", Value, SearchParameter.ParamTestEnum.InList)
             Case DBFindEnum.ByEntityID
                 db.AddSelectParameter("EntityID", Value)
+            Case DBFindEnum.ByType
+                db.AddSelectParameter("Type", Value)
 
         End Select
         db.DBSelectQuery(ClearRecords, _ds, da)

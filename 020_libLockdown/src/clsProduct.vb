@@ -47,6 +47,7 @@ Public Class ProductPriceList
         ByPriceListIDList = 7
         AllWithExemptAmount = 8
         ByPriceListIDListAndProductIDList = 9
+        ByProductIDInList
     End Enum
 
     Enum DBDeleteEnum
@@ -112,6 +113,9 @@ Public Class ProductPriceList
                 Case DBFindEnum.ByProductIDOutOfStock
                     DBBuild_OutOfStockInProductList(Globals.GlobalSettings.Database, Value)
                     .DBSelectQuery(ClearRecords, _ds, adapter)
+                Case DBFindEnum.ByProductIDInList
+                    ' Value is a product ID list such as "(-1,4,9)".
+                    .DBSelectQuery(ClearRecords, _ds, adapter, "ProductID", Value, SearchParameter.ParamTestEnum.InList)
             End Select
         End With
     End Function

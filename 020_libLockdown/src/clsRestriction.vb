@@ -184,6 +184,7 @@ Public Class RestrictionFundList
         ByRestrictionID = 4
         ByFundNoBilling = 5
         ByRestrictionIDList = 6
+        FundGroupID
     End Enum
     Public Function DBFind(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, ByVal Value As Object) As Object
         Dim db As Database = Globals.GlobalSettings.Database, da As IDbDataAdapter = Globals.GlobalSettings.Database.TableAdapters.RestrictionFunds.DataAdapter

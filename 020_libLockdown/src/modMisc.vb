@@ -376,23 +376,16 @@ Public Module modMisc
     ''' A wrapper around EventLog entries to select either the event logs or the custom logs for Lockdown
     ''' </summary>
     ''' <param name="Type">Possible values are "Error", "Warning", "Information", "FailureAudit", and "SuccessAudit"</param>
-    Public Sub EventLogEntry(ByVal Logger As Type, ByVal Message As String, Optional ByVal Type As EventLogType = EventLogType.Information)
-        EventLogEntry(Logger.ToString, Message, Type, Nothing)
+    Public Sub EventLogEntry(ByVal Logger As Type, ByVal Message As String, Optional ByVal Type As EventLogType = EventLogType.Information, Optional ByVal ex As Exception = Nothing, Optional ByVal WriteToEventLog As Boolean = True)
+        EventLogEntry(Logger.ToString, Message, Type, ex, WriteToEventLog)
     End Sub
 
     ''' <summary>
     ''' A wrapper around EventLog entries to select either the event logs or the custom logs for Lockdown
     ''' </summary>
     ''' <param name="Type">Possible values are "Error", "Warning", "Information", "FailureAudit", and "SuccessAudit"</param>
-    Public Sub EventLogEntry(ByVal Logger As Type, ByVal Message As String, ByVal Type As EventLogType, ByVal ex As Exception)
-        EventLogEntry(Logger.ToString, Message, Type, ex)
-    End Sub
-
-    ''' <summary>
-    ''' A wrapper around EventLog entries to select either the event logs or the custom logs for Lockdown
-    ''' </summary>
-    ''' <param name="Type">Possible values are "Error", "Warning", "Information", "FailureAudit", and "SuccessAudit"</param>
-    Public Sub EventLogEntry(ByVal Logger As String, ByVal Message As String, ByVal Type As EventLogType, ByVal ex As Exception)
+    ''' <param name="WriteToEventLog">False sends the entry to log4net only, not to the event log or diagnostic file</param>
+    Public Sub EventLogEntry(ByVal Logger As String, ByVal Message As String, ByVal Type As EventLogType, ByVal ex As Exception, Optional ByVal WriteToEventLog As Boolean = True)
 
         ' The exception's message is appended to the text, but not its stack trace.
         If Not IsNothing(ex) Then
@@ -401,9 +394,9 @@ Public Module modMisc
 
         Try
             ' log4net gets every entry, including Debug. The event log and diagnostic file do not
-            ' get Debug entries.
+            ' get Debug entries, nor those written with WriteToEventLog False.
             LogToLog4Net(Message, Type, New LogWrapper(Logger))
-            If Type <> EventLogType.Debug Then
+            If Type <> EventLogType.Debug AndAlso WriteToEventLog Then
                 ' The EventLogType value is passed by number to EventLogEntryType, so members
                 ' other than Debug must keep matching values.
                 Dim Level As Object = Type

@@ -44,7 +44,7 @@ Public Class BillingCodeBox
                 Case InterfaceModeEnum.XJail
                     list = GlobalSettings.UserOptions.XJailBillingCodePrivilegeList()
                 Case InterfaceModeEnum.PenningtonZuercher
-                    list = GlobalSettings.UserOptions.PenningtonZuercherPrivilegeList()
+                    list = GlobalSettings.UserOptions.EvtarixZuercherPrivilegeList()
             End Select
 
             'add a dummy code to the list
@@ -122,7 +122,7 @@ Public Class BillingCodeBox
             Case InterfaceModeEnum.XJail
                 list = GlobalSettings.UserOptions.XJailBillingCodePrivilegeList()
             Case InterfaceModeEnum.PenningtonZuercher
-                list = GlobalSettings.UserOptions.PenningtonZuercherPrivilegeList()
+                list = GlobalSettings.UserOptions.EvtarixZuercherPrivilegeList()
         End Select
 
         ' UpdateDisplay writes -1 when no stored code is selected, so this also rejects saving
@@ -186,7 +186,7 @@ Public Class BillingCodeBox
                 Case InterfaceModeEnum.XJail
                     BillCodes = GlobalSettings.UserOptions.XJailBillingCodePrivilegeList()
                 Case InterfaceModeEnum.PenningtonZuercher
-                    BillCodes = GlobalSettings.UserOptions.PenningtonZuercherPrivilegeList()
+                    BillCodes = GlobalSettings.UserOptions.EvtarixZuercherPrivilegeList()
             End Select
 
             Codes = Split(BillCodes, "|")
@@ -222,7 +222,7 @@ Public Class BillingCodeBox
             Case InterfaceModeEnum.XJail
                 GlobalSettings.UserOptions.XJailBillingCodePrivilegeList = strout
             Case InterfaceModeEnum.PenningtonZuercher
-                GlobalSettings.UserOptions.PenningtonZuercherPrivilegeList = strout.ToUpper
+                GlobalSettings.UserOptions.EvtarixZuercherPrivilegeList = strout.ToUpper
         End Select
     End Sub
 

@@ -176,7 +176,7 @@ Partial Public Class Form1
                     ' CysaRiaInterfaceEnabled, CysaRiaXMLInterfaceEnabled, RentaNexInterfaceEnabled and
                     ' CysaRiaWSInterfaceEnabled branches use this list. The other vendor classes
                     ' are called without it.
-                    fil.DBFind(True, FinancialEntityList.DBFindEnum.ResidentsForPhoneExport, FinancialEntity.EntityGroupEnum.Resident)
+                    fil.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident)
                     fil.DBFind(False, FinancialEntityList.DBFindEnum.ResidentReleaseDateAfter, FinancialEntity.EntityGroupEnum.Resident, DateToday)
                     Dim blnExportSuccess As Boolean = True
                     Try
@@ -190,7 +190,7 @@ Partial Public Class Form1
                         ElseIf GlobalSettings.UserOptions.CysaRiaXMLInterfaceEnabled Then
                             Dim ptxml As New CysariaXML
                             For Each res As FinancialEntity In fil
-                                ptxml.ExportResident(res, CysariaXML.RecordType.Resident)
+                                ptxml.ExportResident(res, CysariaXML.RecordType.Add)
                             Next
                         ElseIf GlobalSettings.UserOptions.RentaNexInterfaceEnabled Then
                             Dim rentanex As New RentaNexPhoneExport
@@ -394,15 +394,15 @@ Partial Public Class Form1
                             Dim objFileIO As TFFileFromString
 
                             Select Case GlobalSettings.UserOptions.DebtExportFormat
-                                Case AgencyExportTypeEnum.ProfessionalPlacement
+                                Case DebtExportFormat.PPS
                                     objFileIO = New ProfessionalPlacementExport
                                     objFileIO.FileName = IO.Path.Combine(GlobalSettings.UserOptions.DebtExportFolder, "Collections.csv")
                                     CType(objFileIO, ProfessionalPlacementExport).Export(debtcollection)
-                                Case AgencyExportTypeEnum.HES
+                                Case DebtExportFormat.HES
                                     objFileIO = New HESDebtExport()
                                     objFileIO.FileName = IO.Path.Combine(GlobalSettings.UserOptions.DebtExportFolder, "Collections.csv")
                                     CType(objFileIO, HESDebtExport).Export(debtcollection)
-                                Case AgencyExportTypeEnum.TRIP
+                                Case DebtExportFormat.TRIP
                                     objFileIO = New TRIPXMLDebtIO()
                                     ' Debt exports alternate with imports. An export is allowed
                                     ' only if no export has happened since the last import, or if
@@ -436,7 +436,7 @@ Partial Public Class Form1
                                     Else
                                         Throw New Exception("You have not recieved an import since your last export")
                                     End If
-                                Case AgencyExportTypeEnum.StrongerDebtCollection
+                                Case DebtExportFormat.SDC
                                     Dim fileIOsdc As New SDCDebtFile
                                     ' StrongerDebtCollection uses the same
                                     ' LastTRIPExport/LastTRIPImport pair as TRIP, so an export
@@ -612,7 +612,7 @@ Partial Public Class Form1
                     Dim fil As New FinancialEntityList
                     Dim prl As New ProductList
                     fil.DBFind(True, FinancialEntityList.DBFindEnum.All, FinancialEntity.EntityGroupEnum.Resident)
-                    prl.DBFind(True, ProductList.DBFindEnum.IsActiveWhereLike, 0)
+                    prl.DBFind(True, ProductList.DBFindEnum.AllActiveProducts, 0)
 
                     Dim st As New SyncTester(GlobalSettings.StationConfig.DBConnectString(GlobalSettings.Site.DBName), fil, prl)
                     Dim syncThread As New System.Threading.Thread(AddressOf st.TESTSimulateSync)
@@ -1142,7 +1142,7 @@ Partial Public Class Form1
                             If File.Exists(_TFVendingMachineIO.FileName) Then
                                 importStatus = _TFVendingMachineIO.FileName
                                 Dim sellers As New FinancialEntityList
-                                sellers.DBFind(True, FinancialEntityList.DBFindEnum.All, FinancialEntity.EntityGroupEnum.Seller)
+                                sellers.DBFind(True, FinancialEntityList.DBFindEnum.All, FinancialEntity.EntityGroupEnum.CustomerSite)
                                 ' Vending machines are always attached to the first seller
                                 ' returned by the lookup.
                                 _TFVendingMachineIO.Customer = sellers(0)
@@ -1553,13 +1553,13 @@ Partial Public Class Form1
                     InmateAdd(Nothing, False, Nothing, False, False, Not GlobalSettings.UserOptions.EnableHoldInterface, frmAdd.PaymentTasks.Deposit, False, True)
 
                 Case "Write Checks"
-                    InmateCheck()
+                    InmateCheck(Nothing, False)
 
                 Case "Damaged Check"
-                    DamagedCheck()
+                    DamagedCheck(Nothing, False)
 
                 Case "Billing"
-                    InmateBill()
+                    InmateBill(Nothing, False)
 
                 Case "Fix Mistakes"
                     DisplayStack.ShowScreen(DisplayStack.DisplayScreenEnum.VoidTransaction)
@@ -1612,7 +1612,7 @@ Partial Public Class Form1
                     Dim inmateID As String = frm.UserInput
 
                     Dim ents As New FinancialEntityList
-                    ents.DBFind(True, FinancialEntityList.DBFindEnum.InmateID, inmateID)
+                    ents.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, inmateID)
 
                     ' An unknown resident ID is reported before any service call is made.
                     If ents.Count = 0 Then
@@ -1803,7 +1803,7 @@ Partial Public Class Form1
                         ' The shared name uses the literal "[ICSKioskInterfacePath]" token in
                         ' place of the real folder.
                         ics.SharedDocumentFileName = Path.Combine(Path.Combine("[ICSKioskInterfacePath]", "Residents"), GlobalSettings.UserOptions.ICSAgencyID & "_inmate_" & DateTime.Now.ToString("yyyyMMddhhmmss") & ".xml")
-                        resList.DBFind(True, FinancialEntityList.DBFindEnum.ResidentsForPhoneExport, FinancialEntity.EntityGroupEnum.Resident)
+                        resList.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident)
                         ics.Residents = resList
                         ics.Export()
                     Catch ex As Exception
@@ -1832,7 +1832,7 @@ Partial Public Class Form1
                     Dim pCash As New CashDrawerList
                     ' Loads the single drawer whose id matches PettyCashDrawerID, and the count
                     ' form uses the first row.
-                    pCash.DBFind(CashDrawerList.DBFindEnum.Exact, GlobalSettings.UserOptions.PettyCashDrawerID)
+                    pCash.DBFind(CashDrawerList.DBFindEnum.ByID, GlobalSettings.UserOptions.PettyCashDrawerID)
                     frm.PettyCashDrawer = pCash(0)
                     frm.ShowDialog()
                 Case "Petty Cash Reports"
@@ -1899,9 +1899,9 @@ Partial Public Class Form1
                 Case "WV Resident Export"
                     Try
                         ShowWaitBox("Exporting Residents")
-                        Dim wvio As New CalrevelWVInterface
+                        Dim wvio As New WVCalrevelInterface
                         Dim fle As New FinancialEntityList
-                        fle.DBFind(True, FinancialEntityList.DBFindEnum.ResidentsForPhoneExport, FinancialEntity.EntityGroupEnum.Resident)
+                        fle.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident)
                         wvio.FileName = IO.Path.Combine(GlobalSettings.UserOptions.WVResidentExportFolder, "Residents.txt")
                         wvio.Export(fle)
                         CloseWait()
@@ -1922,7 +1922,7 @@ Partial Public Class Form1
                         rwe.ExportDebugLog = True
                         ' This is a full resident sync, with a debug log written so its location
                         ' can be reported below.
-                        rwe.Export(LockdownTransfer.ILockdownTransferResidentUploadTypes.FullResidentSync, False)
+                        rwe.Export(LockdownTransfer.ILockdownTransferResidentUploadTypes.Force, False)
 
                         MessageBox.Show("Resident web export complete." + Environment.NewLine +
                                         "Number of Residents uploaded: " + rwe.ExportedResidentCount.ToString() + Environment.NewLine +
@@ -1954,7 +1954,7 @@ Partial Public Class Form1
                         ShowWaitBox("Exporting Residents")
                         Dim gres As New GenericExternalBillingIO
                         Dim fle As New FinancialEntityList
-                        fle.DBFind(True, FinancialEntityList.DBFindEnum.ResidentsForPhoneExport, FinancialEntity.EntityGroupEnum.Resident)
+                        fle.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident)
                         gres.FileName = IO.Path.Combine(GlobalSettings.UserOptions.GenericBillingExportFolder, "Residents.txt")
                         gres.Export(fle)
                         CloseWait()
@@ -1989,7 +1989,7 @@ Partial Public Class Form1
                     cardInquiry.Dispose()
                 Case "Found Card"
                     Dim foundCardInquiry As New frmResidentSmartCard()
-                    foundCardInquiry.Mode = ISmartCard.SmartCardModeEnum.FindInmate
+                    foundCardInquiry.Mode = ISmartCard.SmartCardModeEnum.FoundCard
                     foundCardInquiry.StartPosition = FormStartPosition.CenterParent
                     foundCardInquiry.ShowDialog(Me)
                     foundCardInquiry.Dispose()

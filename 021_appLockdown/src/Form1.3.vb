@@ -412,7 +412,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' The single-argument form passes 0 as the second argument.
     ''' </summary>
-    Sub ShowFixScreen(ByVal Type As TransactionType)
+    Sub ShowFixScreen(ByVal Type As Transaction.TransactionType)
         ShowFixScreen(Type, 0)
     End Sub
 

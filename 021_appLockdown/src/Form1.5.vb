@@ -43,7 +43,7 @@ Partial Public Class Form1
                     ' after five ticks, and the sixth tick installs the update without asking.
                     ' Choosing "Wait" in the prompt resets it to 0.
                     If _UpdateCounter < 0 Then
-                        Dim updater As Update = Update.GetUpdater(Update.ProcessTypes.Server)
+                        Dim updater As Update = libLockdown.Update.GetUpdater(libLockdown.Update.ProcessTypes.Lockdown)
                         If updater.UpdateRequired Then
                             _UpdateCounter += 1
                             Dim msg As New frmCustomPrompt(60000, frmCustomPrompt.CustomOptions.Option1) With {
@@ -67,7 +67,7 @@ Partial Public Class Form1
                             updater.CleanupOldVersions()
                         End If
                     ElseIf _UpdateCounter > 4 Then
-                        Dim updater As Update = Update.GetUpdater(Update.ProcessTypes.Server)
+                        Dim updater As Update = libLockdown.Update.GetUpdater(libLockdown.Update.ProcessTypes.Lockdown)
                         If updater.UpdateRequired Then
                             updater.DoUpdate()
                             Dim msg As New frmCustomPrompt(60000, frmCustomPrompt.CustomOptions.Option2) With {
@@ -85,7 +85,7 @@ Partial Public Class Form1
                     End If
                 Catch ex As Exception
                     ' Update errors are logged here so the rest of the tick still runs.
-                    GlobalSettings.Station.LogUpdateError(Update.ProcessTypes.Server, ex.ToString)
+                    GlobalSettings.Station.LogUpdateError(libLockdown.Update.ProcessTypes.Lockdown, ex.ToString)
                 End Try
             End If
 
@@ -267,7 +267,7 @@ Partial Public Class Form1
                 Dim newMaxDate As Date = Date.Now
                 Dim docGuid As Guid
 
-                reList.DBFind(True, ResidentEventList.DBFindEnum.DBFindPendingDebtLetters, Nothing)
+                reList.DBFind(True, ResidentEventList.DBFindEnum.FirstDebtLettersNeedingPrinted, Nothing)
                 For Each reData In reList
                     Try
                         Dim findList As New FinancialEntityList
@@ -276,7 +276,7 @@ Partial Public Class Form1
                         reData.PrintingStatus = ResidentEvent.PrintingStatusEnum.AttemptingToPrint
                         reData.DBUpdate(Nothing)
                         findList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, reData.EntityID)
-                        docGuid = RunDebtLetterReport(modPrinting.ViewPrintEnum.Print, findList, False, debtLetterMinDate, newMaxDate, FinancialEntity.DebtLetterTypes.Standard, False, GlobalSettings.UserOptions.AutoCloseDebtLetterPrinterName)
+                        docGuid = RunDebtLetterReport(modPrinting.ViewPrintEnum.Print, findList, False, debtLetterMinDate, newMaxDate, FinancialEntity.DebtLetterTypes.First, False, GlobalSettings.UserOptions.AutoCloseDebtLetterPrinterName)
 
                         reData.PrintingStatus = ResidentEvent.PrintingStatusEnum.Printed
                         reData.PrintedDate = libLockdown.DateNow

@@ -227,7 +227,7 @@ Partial Public Class Form1
                 If DateTime.Now.Subtract(LastFileTransfer) > TimeSpan.FromMinutes(5) Or ForceTransfer Then
                     If GlobalSettings.UserOptions.IsWarehouse() Then
                         Dim CL As New CustomerDetailList
-                        CL.DBFind(CustomerDetailList.DBFindEnum.CustomerID, 0)
+                        CL.DBFind(CustomerDetailList.DBFindEnum.All, 0)
                         FileTransfer = New TransferThreadWrapper(GlobalSettings.CurrentFacility.UserOptions.EmailSiteCode(),
                                                                  GlobalSettings.UserOptions.LockdownTransferEndpoint(),
                                                                  GlobalSettings.CurrentFacility.UserOptions.LockdownTransferAccessToken(),

@@ -47,8 +47,8 @@ Public Class GridRowMoveData
         For RowCount = 0 To Me._Source.Selected.Rows.Count - 1
             ' The key cell must convert to Integer, or this throws.
             tId = CType(Me._Source.Selected.Rows(RowCount).Cells(_PKName).Value, Integer)
-            ' The grid must be bound to a TableCollectionBase, or the cast fails.
-            tTbl = CType(Me._Source.DataSource, libLockdown.TableCollectionBase).BaseDataset.Tables(_TableName)
+            ' The grid must be bound to a TableCollectionBase list, or the late-bound call fails.
+            tTbl = CType(Me._Source.DataSource, Object).BaseDataset.Tables(_TableName)
             ' Find needs the table's primary key set; an unmatched key leaves Nothing in that
             ' slot.
             tRows(RowCount) = tTbl.Rows.Find(tId)

@@ -47,7 +47,7 @@ Public Class MailMerge
             ' an empty Contact when there is none.
             _Resident = Value
             Dim myContacts As New libLockdown.ContactList
-            myContacts.DBFind(libLockdown.ContactList.DBFindEnum.ByEntityID, _Resident.EntityID, libLockdown.Contact.ContactType.ResidentHome)
+            myContacts.DBFind(libLockdown.ContactList.DBFindEnum.ByEntityID, _Resident.EntityID, libLockdown.Contact.ContactType.Primary)
             If myContacts.Count = 0 Then
                 _Contact = New libLockdown.Contact
             Else

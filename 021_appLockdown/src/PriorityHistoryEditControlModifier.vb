@@ -264,7 +264,7 @@ Public Class PriorityHistoryEditControlModifier
                     PictureBox.Image = PriorityStationImage
                 Case clDatabase.Registry.Priority.Global
                     PictureBox.Image = PriorityGlobalImage
-                Case clDatabase.Registry.Priority.NoSetting
+                Case clDatabase.Registry.Priority.NoneAssigned
                     PictureBox.Image = PriorityNoneImage
                 Case clDatabase.Registry.Priority.Facility
                     PictureBox.Image = PriorityFacilityImage

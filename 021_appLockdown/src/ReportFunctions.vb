@@ -38,7 +38,7 @@ Public Class ReportFunctions
             End If
 
             Select Case Account.AccountNumber
-                Case libLockdown.AccountList.AccountType.Fund
+                Case libLockdown.AccountList.AccountType.LIAB_FUND_BALANCE
                     ' With a BankAccounts list given, a fund row is also shown at zero when
                     ' its bank account is in that list.
                     If Not BankAccounts Is Nothing Then
@@ -72,7 +72,7 @@ Public Class ReportFunctions
                             BalancesString.Append(MoneyFormat(Account.Balance))
                         End If
                     End If
-                Case libLockdown.AccountList.AccountType.Debt
+                Case libLockdown.AccountList.AccountType.ASSET_RESIDENT_DEBT
                     'Only show debts with a balance.
                     If Account.Balance <> 0 Then
                         If FirstTime Then
@@ -93,7 +93,7 @@ Public Class ReportFunctions
 
                         BalancesString.Append(MoneyFormat(Account.Balance))
                     End If
-                Case libLockdown.AccountList.AccountType.Ledger
+                Case libLockdown.AccountList.AccountType.LIAB_RESIDENT_BALANCES
                     'show for main, savings, mandatory, bail, voluntary and hold
                     If Account.Balance <> 0 Or Account.BankAccountID = Resident.PrimaryBankAccountID And Not Account.SubAccountKey = 3 And Account.SubAccountKey = 1 Then
                         If FirstTime Then
@@ -182,7 +182,7 @@ Public Class ReportFunctions
 
                 ' Only debt, fund and ledger accounts produce rows; other account types are
                 ' skipped.
-                If Account.AccountNumber = libLockdown.AccountList.AccountType.Debt Or Account.AccountNumber = libLockdown.AccountList.AccountType.Fund Or Account.AccountNumber = libLockdown.AccountList.AccountType.Ledger Then
+                If Account.AccountNumber = libLockdown.AccountList.AccountType.ASSET_RESIDENT_DEBT Or Account.AccountNumber = libLockdown.AccountList.AccountType.LIAB_FUND_BALANCE Or Account.AccountNumber = libLockdown.AccountList.AccountType.LIAB_RESIDENT_BALANCES Then
                     If libLockdown.Globals.GlobalSettings.UserOptions.ReceiptCurrentBalance Then
                         AcctBalance = Account.Balance
                     Else
@@ -196,7 +196,7 @@ Public Class ReportFunctions
                     End If
 
                     Select Case Account.AccountNumber
-                        Case libLockdown.AccountList.AccountType.Debt
+                        Case libLockdown.AccountList.AccountType.ASSET_RESIDENT_DEBT
                             If AcctBalance <> 0 Then
 
                                 'Only show debts with a balance.
@@ -226,7 +226,7 @@ Public Class ReportFunctions
                             End If
                         ' Unlike the main list, fund rows here are shown even at a zero
                         ' balance.
-                        Case libLockdown.AccountList.AccountType.Fund
+                        Case libLockdown.AccountList.AccountType.LIAB_FUND_BALANCE
                             If FirstTime Then
                                 AccountsString.Append(vbNewLine)
                                 BalancesString.Append(vbNewLine)
@@ -236,7 +236,7 @@ Public Class ReportFunctions
 
                             AccountsString.Append(BankAccountLabel & "Fund Balance:")
                             BalancesString.Append(MoneyFormat(AcctBalance))
-                        Case libLockdown.AccountList.AccountType.Ledger
+                        Case libLockdown.AccountList.AccountType.LIAB_RESIDENT_BALANCES
                             ' VB evaluates And before Or. A zero ledger row is shown for any
                             ' sub-account except held (3) on the transaction's bank account.
                             If Account.Balance <> 0 Or Account.BankAccountID = MainTransaction.BankAccountID And Not Account.SubAccountKey = 3 Then
@@ -288,7 +288,7 @@ Public Class ReportFunctions
         ' debt is positive. It also requires a Pay or Refund transaction.
         If TotalDebt > 0 Then
             If Not MainTransaction Is Nothing Then
-                If MainTransaction.Type = libLockdown.Transaction.TransType.Pay Or MainTransaction.Type = libLockdown.Transaction.TransType.Refund Then
+                If MainTransaction.Type = libLockdown.Transaction.TransactionType.BillPayment Or MainTransaction.Type = libLockdown.Transaction.TransactionType.Refund Then
                     If FirstTime Then
                         AccountsString.Append(vbNewLine)
                         BalancesString.Append(vbNewLine)

@@ -78,7 +78,7 @@ Partial Public Class frmAdminOptions
 						' Looks up the fund by the selected item's DataValue. When there is more
 						' than one match, only the first is used. When there is none, the user
 						' sees "Missing debt fund" and nothing is imported.
-						Call kDebtFund.DBFind(True, FinancialEntityList.DBFindEnum.PB, cmbImportDebtFund.SelectedItem.DataValue, True)
+						Call kDebtFund.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, cmbImportDebtFund.SelectedItem.DataValue, True)
 
 						If kDebtFund.Count > 0 Then
 							Dim kMAConversion As New AlriVoDebt
@@ -105,7 +105,7 @@ Partial Public Class frmAdminOptions
 						End If
 					ElseIf cmbConversionFormat.SelectedItem.DataValue = ConversionTypeEnum.CyrelorFilePrint Then
 						Dim kDebtFund As New FinancialEntityList
-						Call kDebtFund.DBFind(True, FinancialEntityList.DBFindEnum.PB, cmbImportDebtFund.SelectedItem.DataValue, True)
+						Call kDebtFund.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, cmbImportDebtFund.SelectedItem.DataValue, True)
 
 						If kDebtFund.Count > 0 Then
 							Dim kSFPConversion As New CyrelorFilePrintDebt
@@ -126,7 +126,7 @@ Partial Public Class frmAdminOptions
 						End If
 					ElseIf cmbConversionFormat.SelectedItem.DataValue = ConversionTypeEnum.DSI Then
 						Dim kDebtFund As New FinancialEntityList
-						Call kDebtFund.DBFind(True, FinancialEntityList.DBFindEnum.PB, cmbImportDebtFund.SelectedItem.DataValue, True)
+						Call kDebtFund.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, cmbImportDebtFund.SelectedItem.DataValue, True)
 
 						If kDebtFund.Count > 0 Then
 							Dim kDSIConversion As New DSIDebtImport
@@ -159,7 +159,7 @@ Partial Public Class frmAdminOptions
 						End Try
 					ElseIf cmbConversionFormat.SelectedItem.DataValue = ConversionTypeEnum.PelteVia Then
 						Dim kDebtFund As New FinancialEntityList
-						Call kDebtFund.DBFind(True, FinancialEntityList.DBFindEnum.PB, cmbImportDebtFund.SelectedItem.DataValue, True)
+						Call kDebtFund.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, cmbImportDebtFund.SelectedItem.DataValue, True)
 
 						If kDebtFund.Count > 0 Then
 							Dim kMHIConversion As New PelteViaDebtImport

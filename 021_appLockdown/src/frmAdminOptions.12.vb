@@ -42,7 +42,7 @@ Partial Public Class frmAdminOptions
         cmbNewWorldMSDUrinalysisFund.Items.Clear()
         cmbBluHorseProcessingFeeFund.Items.Clear()
         'get the list of financial entities.
-        efl.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Fund)
+        efl.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.SiteFund)
         ' The filter and sort must be in place before the loop. Both the items and the running
         ' index follow this order, so a different order or filter here moves every selection with
         ' it.

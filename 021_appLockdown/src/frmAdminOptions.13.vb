@@ -57,7 +57,7 @@ Partial Public Class frmAdminOptions
 
         LANDAVELInterface = New ClbItem
         LANDAVELInterface.DisplayText = "Generic LANDAVEL 1"
-        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.GenericLANDAVEL
+        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.GenericLANDAVEL1
         Interfaces.Add(LANDAVELInterface)
 
         LANDAVELInterface = New ClbItem
@@ -280,7 +280,7 @@ Partial Public Class frmAdminOptions
 
         LANDAVELInterface = New ClbItem
         LANDAVELInterface.DisplayText = "XJail"
-        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.XJAIL
+        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.XJail
         Interfaces.Add(LANDAVELInterface)
 
         LANDAVELInterface = New ClbItem
@@ -300,12 +300,12 @@ Partial Public Class frmAdminOptions
 
         LANDAVELInterface = New ClbItem
         LANDAVELInterface.DisplayText = "Spillman WS 4.6"
-        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.Spillman46WS
+        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.SpillmanWS46
         Interfaces.Add(LANDAVELInterface)
 
         LANDAVELInterface = New ClbItem
         LANDAVELInterface.DisplayText = "Spillman WS 6.2+"
-        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.Spillman62WS
+        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.SpillmanWS62Plus
         Interfaces.Add(LANDAVELInterface)
 
         LANDAVELInterface = New ClbItem
@@ -320,7 +320,7 @@ Partial Public Class frmAdminOptions
 
         LANDAVELInterface = New ClbItem
         LANDAVELInterface.DisplayText = "WellaTec Interface"
-        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.STT
+        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.WellaTecInterface
         Interfaces.Add(LANDAVELInterface)
 
         LANDAVELInterface = New ClbItem
@@ -355,12 +355,12 @@ Partial Public Class frmAdminOptions
 
         LANDAVELInterface = New ClbItem
         LANDAVELInterface.DisplayText = "OSSI w/ Billing"
-        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.OSSIBilling
+        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.OSSIWithBilling
         Interfaces.Add(LANDAVELInterface)
 
         LANDAVELInterface = New ClbItem
         LANDAVELInterface.DisplayText = "OSSI w/ Billing 2"
-        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.OSSIBilling2
+        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.OSSIWithBillingZalnoria
         Interfaces.Add(LANDAVELInterface)
 
         LANDAVELInterface = New ClbItem
@@ -440,7 +440,7 @@ Partial Public Class frmAdminOptions
 
         LANDAVELInterface = New ClbItem
         LANDAVELInterface.DisplayText = "ICON"
-        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.NetsmartICON
+        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.ICON
         Interfaces.Add(LANDAVELInterface)
 
         LANDAVELInterface = New ClbItem
@@ -570,7 +570,7 @@ Partial Public Class frmAdminOptions
 
         LANDAVELInterface = New ClbItem
         LANDAVELInterface.DisplayText = "EForce WS"
-        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.EForce_WS
+        LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.eForceWeb
         Interfaces.Add(LANDAVELInterface)
 
         LANDAVELInterface = New ClbItem

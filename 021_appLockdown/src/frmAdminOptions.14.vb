@@ -253,7 +253,7 @@ Partial Public Class frmAdminOptions
         ' For example, the first vendor is at 1.
         lIndex += 1
 
-        oList.DBFind(True, FinancialEntityList.DBFindEnum.EntitiesOfType, FinancialEntity.EntityGroupEnum.Vendor, True)
+        oList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Vendor, True)
         For Each oEntity In oList
             cmbVendors.Items.Add(oEntity.EntityID, oEntity.ReceiptName)
 
@@ -332,14 +332,14 @@ Partial Public Class frmAdminOptions
 
         oItem = New ValueListItem
         oItem.DisplayText = "System Identifier"
-        oItem.DataValue = libLockdown.DRABEVOBulkOMSJMSInterface.ResidentIdField.SSI
+        oItem.DataValue = libLockdown.DRABEVOBulkOMSJMSInterface.ResidentIdField.SystemIdentifier
         cmbDRABEVOBulkOMSJMSPrimary.Items.Add(oItem)
         If libLockdown.Globals.GlobalSettings.UserOptions.DRABEVOBulkOMSJMSPrimaryID("") = oItem.DataValue Then
             cmbDRABEVOBulkOMSJMSPrimary.SelectedItem = oItem
         End If
         oItem = New ValueListItem
         oItem.DisplayText = "System Identifier"
-        oItem.DataValue = libLockdown.DRABEVOBulkOMSJMSInterface.ResidentIdField.SSI
+        oItem.DataValue = libLockdown.DRABEVOBulkOMSJMSInterface.ResidentIdField.SystemIdentifier
         cmbDRABEVOBulkOMSJMSSecondary.Items.Add(oItem)
         If libLockdown.Globals.GlobalSettings.UserOptions.DRABEVOBulkOMSJMSSecondaryID("") = oItem.DataValue Then
             cmbDRABEVOBulkOMSJMSSecondary.SelectedItem = oItem
@@ -349,14 +349,14 @@ Partial Public Class frmAdminOptions
         ' Keep the label and the value paired as they are when reordering these items.
         oItem = New ValueListItem
         oItem.DisplayText = "TID"
-        oItem.DataValue = libLockdown.DRABEVOBulkOMSJMSInterface.ResidentIdField.ResidentId
+        oItem.DataValue = libLockdown.DRABEVOBulkOMSJMSInterface.ResidentIdField.TID
         cmbDRABEVOBulkOMSJMSPrimary.Items.Add(oItem)
         If libLockdown.Globals.GlobalSettings.UserOptions.DRABEVOBulkOMSJMSPrimaryID("") = oItem.DataValue Then
             cmbDRABEVOBulkOMSJMSPrimary.SelectedItem = oItem
         End If
         oItem = New ValueListItem
         oItem.DisplayText = "TID"
-        oItem.DataValue = libLockdown.DRABEVOBulkOMSJMSInterface.ResidentIdField.ResidentId
+        oItem.DataValue = libLockdown.DRABEVOBulkOMSJMSInterface.ResidentIdField.TID
         cmbDRABEVOBulkOMSJMSSecondary.Items.Add(oItem)
         If libLockdown.Globals.GlobalSettings.UserOptions.DRABEVOBulkOMSJMSSecondaryID("") = oItem.DataValue Then
             cmbDRABEVOBulkOMSJMSSecondary.SelectedItem = oItem

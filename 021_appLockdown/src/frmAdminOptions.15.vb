@@ -104,7 +104,7 @@ Partial Public Class frmAdminOptions
                 Case TFFileIOBase.Interfaces.Smart
                     pnlSmartOptions.Visible = True
                     pnlSmartOptions.BringToFront()
-                Case TFFileIOBase.Interfaces.EAGLE
+                Case TFFileIOBase.Interfaces.GoldenEagle
                     pnlEagleOptions.Visible = True
                     pnlEagleOptions.BringToFront()
                 Case TFFileIOBase.Interfaces.WITS
@@ -115,7 +115,7 @@ Partial Public Class frmAdminOptions
                     pnlDSIOptions.BringToFront()
                 ' OSSI and SunGard share one panel. AIS also uses this panel further down, so a
                 ' control added here shows for all three.
-                Case TFFileIOBase.Interfaces.OSSI, TFFileIOBase.Interfaces.SunGard
+                Case TFFileIOBase.Interfaces.SunGardOSSI, TFFileIOBase.Interfaces.SunGardOSSI
                     pnlSunGardOSSIOptions.Visible = True
                     pnlSunGardOSSIOptions.BringToFront()
                 Case TFFileIOBase.Interfaces.Selvinix
@@ -165,12 +165,12 @@ Partial Public Class frmAdminOptions
                 Case TFFileIOBase.Interfaces.AIS
                     pnlSunGardOSSIOptions.Visible = True
                     pnlSunGardOSSIOptions.BringToFront()
-                Case TFFileIOBase.Interfaces.DSIEvolutionDirectImport
+                Case TFFileIOBase.Interfaces.DSIEvolutionDirect
                     pnlDSIEvolutionDirect.Visible = True
                     pnlDSIEvolutionDirect.BringToFront()
                 ' St. Charles also gets the BluHorse bonding panel. It is brought to front last,
                 ' so it sits on top where the two panels overlap.
-                Case TFFileIOBase.Interfaces.GardeNixParishGenericLANDAVEL
+                Case TFFileIOBase.Interfaces.GardeNixGenericLANDAVEL
                     pnlGardeNixGenericLANDAVEL.Visible = True
                     pnlGardeNixGenericLANDAVEL.BringToFront()
                     pnlBluHorseBonding.Visible = True
@@ -184,16 +184,16 @@ Partial Public Class frmAdminOptions
                 Case TFFileIOBase.Interfaces.SouthernSoftwareSync
                     pnlSouthernSoftwareSync.Visible = True
                     pnlSouthernSoftwareSync.BringToFront()
-                Case TFFileIOBase.Interfaces.OSSIDirectImport
+                Case TFFileIOBase.Interfaces.OSSIDirect
                     pnlOSSIDirect.Visible = True
                     pnlOSSIDirect.BringToFront()
-                Case TFFileIOBase.Interfaces.BratevioDirectInput
+                Case TFFileIOBase.Interfaces.BratevioDirect
                     pnlBratevioDirect.Visible = True
                     pnlBratevioDirect.BringToFront()
                 Case TFFileIOBase.Interfaces.SouthernSoftware
                     pnlSouthernSoftware.Visible = True
                     pnlSouthernSoftware.BringToFront()
-                Case TFFileIOBase.Interfaces.JailTrackerSoapService
+                Case TFFileIOBase.Interfaces.JailTrackerV2
                     pnlJailTracker.Visible = True
                     pnlJailTracker.BringToFront()
                 ' BluHorse shows its own panel and the bonding panel. The bonding panel is raised
@@ -204,19 +204,19 @@ Partial Public Class frmAdminOptions
                     ' Check For And Display Bondsman Options
                     pnlBluHorseBonding.Visible = True
                     pnlBluHorseBonding.BringToFront()
-                Case TFFileIOBase.Interfaces.ZuercherWS
+                Case TFFileIOBase.Interfaces.Zuercher
                     pnlZuercherWS.Visible = True
                     pnlZuercherWS.BringToFront()
                 Case TFFileIOBase.Interfaces.eIS
                     pnlEIS.Visible = True
                     pnlEIS.BringToFront()
-                Case TFFileIOBase.Interfaces.EForce
+                Case TFFileIOBase.Interfaces.eForceWeb
                     pnlEForceLANDAVEL.Visible = True
                     pnlEForceLANDAVEL.BringToFront()
-                Case TFFileIOBase.Interfaces.ICONJMS
+                Case TFFileIOBase.Interfaces.ICON
                     pnlICONJMS.Visible = True
                     pnlICONJMS.BringToFront()
-                Case TFFileIOBase.Interfaces.HDIJMSDisport
+                Case TFFileIOBase.Interfaces.HDI
                     pnlHDI.Visible = True
                     pnlHDI.BringToFront()
                 Case TFFileIOBase.Interfaces.PoliceCentral2
@@ -240,7 +240,7 @@ Partial Public Class frmAdminOptions
                 Case TFFileIOBase.Interfaces.SpillmanWS62Plus
                     pnlSpillmanWS62Plus.Visible = True
                     pnlSpillmanWS62Plus.BringToFront()
-                Case TFFileIOBase.Interfaces.RALSAVIADirectImport
+                Case TFFileIOBase.Interfaces.RALSAVIAInterface
                     pnlRALSAVIA.Visible = True
                     pnlRALSAVIA.BringToFront()
                 Case TFFileIOBase.Interfaces.Wise
@@ -249,7 +249,7 @@ Partial Public Class frmAdminOptions
                 Case TFFileIOBase.Interfaces.Wings
                     pnlWings.Visible = True
                     pnlWings.BringToFront()
-                Case TFFileIOBase.Interfaces.DRABEVOBulkOMSJMS
+                Case TFFileIOBase.Interfaces.DRABEVOBulkOMS
                     pnlDRABEVOBulkOMSJMS.Visible = True
                     pnlDRABEVOBulkOMSJMS.BringToFront()
                 Case TFFileIOBase.Interfaces.EvtarixZuercher
@@ -266,7 +266,7 @@ Partial Public Class frmAdminOptions
                     pnlJailTrackerV2.BringToFront()
                 ' Generic LANDAVEL disables the closing checkboxes rather than hiding them, so
                 ' DisplayClosingOptions can still make them visible but they cannot be changed.
-                Case TFFileIOBase.Interfaces.GenericLANDAVEL
+                Case TFFileIOBase.Interfaces.GenericLANDAVEL1
                     pnlGenericLANDAVEL.Visible = True
                     pnlGenericLANDAVEL.BringToFront()
                     chkEnableClosing.Enabled = False
@@ -345,7 +345,7 @@ Partial Public Class frmAdminOptions
         Dim list As New FinancialEntityList
         ' Loads every financial entity, so the booking ID is reset on all accounts, not just
         ' active ones.
-        list.DBFind(True, FinancialEntityList.DBFindEnum.ftLoadAll, 0, True)
+        list.DBFind(True, FinancialEntityList.DBFindEnum.All, 0, True)
 
         For Each fe As FinancialEntity In list
             fe.BookingID = 0
@@ -367,7 +367,7 @@ Partial Public Class frmAdminOptions
     Private Sub DisplayChargeInterfaces()
         Dim aryInterfaces As New ArrayList, k As Object, itmItem As ClbItem
 
-        itmItem = New ClbItem : itmItem.DisplayText = "St. Mary's" : itmItem.DataValue = TFFileIOBase.ChargeInterfaces.schwartz
+        itmItem = New ClbItem : itmItem.DisplayText = "St. Mary's" : itmItem.DataValue = TFFileIOBase.ChargeInterfaces.StMarys
         aryInterfaces.Add(itmItem)
 
         itmItem = New ClbItem : itmItem.DisplayText = "Selvinix" : itmItem.DataValue = TFFileIOBase.ChargeInterfaces.Selvinix
@@ -518,7 +518,7 @@ Partial Public Class frmAdminOptions
 
             For Each i As String In sInvoices
                 If IsNumeric(i) Then
-                    tlInvoices.DBFind(True, TransactionList.DBFindEnum.ftLoadByBookingID, i)
+                    tlInvoices.DBFind(True, TransactionList.DBFindEnum.InvoiceTransByInvoiceID, i)
                 End If
 
                 If tlInvoices.Count > 0 Then
@@ -535,7 +535,7 @@ Partial Public Class frmAdminOptions
                 transactionWriteAmount = tSale.WriteAmount
 
                 'make sure additional credits are taken into account.
-                tlSale.DBFind(True, TransactionList.DBFindEnum.ftLoadByLinkedID, tSale.TransactionID)
+                tlSale.DBFind(True, TransactionList.DBFindEnum.ByCreditOrigTransID, tSale.TransactionID)
                 For Each t As Transaction In tlSale
                     If t.IsVoided = False Then
                         balanceWriteAmount += t.WriteAmount

@@ -67,18 +67,6 @@ Partial Public Class frmAdminOptions
     End Sub
 #End Region
 
-#Region "Bond imports"
-    Private Sub cmdFenmenixBondImportFolder_Click(sender As System.Object, e As System.EventArgs) Handles cmdFenmenixBondImportFolder.Click
-        Dim Path As String = modGeneral.FolderBrowserDialogPath("Select the Folder.", GlobalSettings.StationConfig.SiteFolder)
-        If Path <> "" Then txtFenmenixBondImportFolder.Text = Path
-    End Sub
-
-    Private Sub cmdPeltaviaBondImportFolder_Click(sender As System.Object, e As System.EventArgs) Handles cmdPeltaviaBondImportFolder.Click
-        Dim Path As String = modGeneral.FolderBrowserDialogPath("Select the Folder.", GlobalSettings.StationConfig.SiteFolder)
-        If Path <> "" Then txtPeltaviaBondImportFolder.Text = Path
-    End Sub
-#End Region
-
 #Region "Inventory Adjustment Interface"
     Private Sub cmdInventoryAdjustInterfaceExportFolder_Click(sender As System.Object, e As System.EventArgs) Handles cmdInventoryAdjustInterfaceExportFolder.Click
         Dim Path As String = ""

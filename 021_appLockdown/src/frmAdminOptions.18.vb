@@ -44,11 +44,11 @@ Partial Public Class frmAdminOptions
 
         Dim intCounter As Integer = 0
         Dim entities As New FinancialEntityList
-        entities.DBFind(True, FinancialEntityList.DBFindEnum.OnePropertyEquals, FinancialEntity.EntityGroupEnum.Resident, Nothing, False)
+        entities.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident, Nothing, False)
 
         For Each fe As FinancialEntity In entities
             Dim docs As New SharedDocumentList
-            docs.DBFindByNameAndType(fe.PhotoFile, SharedDocument.FileTypes.JPG)
+            docs.DBFindByNameAndType(fe.PhotoFile, SharedDocument.FileTypes.PhotoFolder)
             If docs.Count > 0 Then
                 With docs(0)
                     .Delete()
@@ -108,7 +108,7 @@ Partial Public Class frmAdminOptions
     End Sub
 
     Private Sub cmbWesternUnionDepositFileFormat_ValueChanged(sender As Object, e As EventArgs) Handles cmbWesternUnionDepositFileFormat.ValueChanged
-        If cmbWesternUnionDepositFileFormat.SelectedItem.DataValue = UserOptions.WesternUnionFileFormatEnum.v2 Then
+        If cmbWesternUnionDepositFileFormat.SelectedItem.DataValue = UserOptions.WesternUnionFileFormatEnum.WesternUnionWADS Then
             chkWUDIAllowDepositsToClosedAccounts.Enabled = True
         Else
             chkWUDIAllowDepositsToClosedAccounts.Enabled = False

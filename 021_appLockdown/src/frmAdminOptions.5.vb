@@ -261,10 +261,10 @@ Partial Public Class frmAdminOptions
                     Case libLockdown.TFFileIOBase.Interfaces.InterSLam
                         Globals.GlobalSettings.UserOptions.InterSLamInterfaceEnabled = setItem
 
-                    Case libLockdown.TFFileIOBase.Interfaces.PortageLTS
+                    Case libLockdown.TFFileIOBase.Interfaces.Portage
                         Globals.GlobalSettings.UserOptions.PortageInterfaceEnabled = setItem
 
-                    Case libLockdown.TFFileIOBase.Interfaces.LockdownGenericLANDAVEL
+                    Case libLockdown.TFFileIOBase.Interfaces.TFGeneric
                         Globals.GlobalSettings.UserOptions.LockdownGenericLANDAVELWithDeposits = setItem
 
                     Case libLockdown.TFFileIOBase.Interfaces.Spillman
@@ -333,13 +333,13 @@ Partial Public Class frmAdminOptions
                     Case libLockdown.TFFileIOBase.Interfaces.EIS
                         Globals.GlobalSettings.UserOptions.EISInterfaceEnabled = setItem
 
-                    Case libLockdown.TFFileIOBase.Interfaces.ZuercherWS
+                    Case libLockdown.TFFileIOBase.Interfaces.Zuercher
                         Globals.GlobalSettings.UserOptions.ZuercherWSInterfaceEnabled = setItem
 
                     Case libLockdown.TFFileIOBase.Interfaces.SouthernSoftwareAlt
                         Globals.GlobalSettings.UserOptions.SouthernSoftwareAltInterfaceEnabled = setItem
 
-                    Case libLockdown.TFFileIOBase.Interfaces.ICONJMS
+                    Case libLockdown.TFFileIOBase.Interfaces.ICON
                         Globals.GlobalSettings.UserOptions.ICONJMSInterfaceEnabled = setItem
 
                     Case libLockdown.TFFileIOBase.Interfaces.NewWorld2
@@ -405,8 +405,8 @@ Partial Public Class frmAdminOptions
                     Case libLockdown.TFFileIOBase.Interfaces.SynergisticSync
                         Globals.GlobalSettings.UserOptions.SynergisticSyncInterfaceEnabled = setItem
 
-                    Case libLockdown.TFFileIOBase.Interfaces.NewWorldCalvertMD
-                        Globals.GlobalSettings.UserOptions.NewWorldCalvertMDInterfaceEnabled = setItem
+                    Case libLockdown.TFFileIOBase.Interfaces.NewWorldMD
+                        Globals.GlobalSettings.UserOptions.NewWorldTelrozaMDInterfaceEnabled = setItem
 
                     Case libLockdown.TFFileIOBase.Interfaces.JailGuardianIO
                         Globals.GlobalSettings.UserOptions.JailGuardianIOInterfaceEnabled = setItem
@@ -438,13 +438,13 @@ Partial Public Class frmAdminOptions
                     Case libLockdown.TFFileIOBase.Interfaces.ASGDC
                         Globals.GlobalSettings.UserOptions.ASGDCInterfaceEnabled = setItem
 
-                    Case libLockdown.TFFileIOBase.Interfaces.LegacyLANDAVEL
+                    Case libLockdown.TFFileIOBase.Interfaces.Legacy
                         Globals.GlobalSettings.UserOptions.LegacyLANDAVELInterfaceEnabled = setItem
 
                     Case libLockdown.TFFileIOBase.Interfaces.Wings
                         Globals.GlobalSettings.UserOptions.WingsInterfaceEnabled = setItem
 
-                    Case libLockdown.TFFileIOBase.Interfaces.DRABEVOBulkOMSJMS
+                    Case libLockdown.TFFileIOBase.Interfaces.DRABEVOBulkOMS
                         Globals.GlobalSettings.UserOptions.DRABEVOBulkOMSJMSInterfaceEnabled = setItem
 
                     Case libLockdown.TFFileIOBase.Interfaces.eForceWeb
@@ -609,8 +609,8 @@ Partial Public Class frmAdminOptions
             Globals.GlobalSettings.UserOptions.SelvinixPhoneInterfacePassword = UcChargeInterfaces1.txtSelvinixPhoneInterfacePassword.Text
             Globals.GlobalSettings.UserOptions.SelvinixPhoneInterfaceServer = UcChargeInterfaces1.txtSelvinixPhoneInterfaceServer.Text
             Globals.GlobalSettings.UserOptions.SelvinixPhoneInterfaceUser = UcChargeInterfaces1.txtSelvinixPhoneInterfaceUser.Text
-            Globals.GlobalSettings.UserOptions.StMarysChargesResidentImportEnabled = UcChargeInterfaces1.chkGalnoVikResidentImport.Checked
-            Globals.GlobalSettings.UserOptions.StMarysChargesBondImportEnabled = UcChargeInterfaces1.chkGalnoVikBondImport.Checked
+            Globals.GlobalSettings.UserOptions.SyvaRaChargesResidentImportEnabled = UcChargeInterfaces1.chkGalnoVikResidentImport.Checked
+            Globals.GlobalSettings.UserOptions.SyvaRaChargesBondImportEnabled = UcChargeInterfaces1.chkGalnoVikBondImport.Checked
             ' The count is stored only when the text parses and is zero or more; blank, negative
             ' or non-numeric text keeps the old value. A number too large for a Long makes CLng
             ' throw, which ends the save at the Catch.
@@ -643,7 +643,7 @@ Partial Public Class frmAdminOptions
             ' Deposits to closed accounts are allowed only with the WUDI_V1 file format; any other
             ' format stores False whatever the checkbox shows. The format combo must have an item
             ' selected, both here and at the format assignment below.
-            If cmbWesternUnionDepositFileFormat.SelectedItem.DataValue = UserOptionEnums.WesternUnionFileFormatEnum.WUDI_V1 Then Globals.GlobalSettings.UserOptions.WesternUnionResidentIOAllowDepositToClosedAccounts = chkWUDIAllowDepositsToClosedAccounts.Checked Else Globals.GlobalSettings.UserOptions.WesternUnionResidentIOAllowDepositToClosedAccounts = False
+            If cmbWesternUnionDepositFileFormat.SelectedItem.DataValue = UserOptionEnums.WesternUnionFileFormatEnum.Standard Then Globals.GlobalSettings.UserOptions.WesternUnionResidentIOAllowDepositToClosedAccounts = chkWUDIAllowDepositsToClosedAccounts.Checked Else Globals.GlobalSettings.UserOptions.WesternUnionResidentIOAllowDepositToClosedAccounts = False
             If cmbWesternUnionDepositFeeFund.SelectedIndex >= 0 Then Globals.GlobalSettings.UserOptions.WesternUnionResidentIOFeeFundID = cmbWesternUnionDepositFeeFund.SelectedItem.DataValue
             If cmbWesternUnionWebFund.SelectedIndex >= 0 Then Globals.GlobalSettings.UserOptions.WesternUnionFundID = cmbWesternUnionWebFund.SelectedItem.DataValue
             Globals.GlobalSettings.UserOptions.WesternUnionWebFeeAmount = nmWesternUnionWebFee.Value

@@ -320,9 +320,9 @@ Partial Public Class frmAdminOptions
                 UcChargeInterfaces1.txtSelvinixPhoneInterfaceServer.Text = oOptions.SelvinixPhoneInterfaceServer(UcChargeInterfaces1.txtSelvinixPhoneInterfaceServer.Name)
                 UcChargeInterfaces1.txtSelvinixPhoneInterfaceUser.Text = oOptions.SelvinixPhoneInterfaceUser(UcChargeInterfaces1.txtSelvinixPhoneInterfaceUser.Name)
 
-                ' These two checkboxes are filled from the StMarys charge import options.
-                UcChargeInterfaces1.chkGalnoVikResidentImport.Checked = oOptions.StMarysChargesResidentImportEnabled(UcChargeInterfaces1.chkGalnoVikResidentImport.Name)
-                UcChargeInterfaces1.chkGalnoVikBondImport.Checked = oOptions.StMarysChargesBondImportEnabled(UcChargeInterfaces1.chkGalnoVikBondImport.Name)
+                ' These two checkboxes are filled from the SyvaRa charge import options.
+                UcChargeInterfaces1.chkGalnoVikResidentImport.Checked = oOptions.SyvaRaChargesResidentImportEnabled(UcChargeInterfaces1.chkGalnoVikResidentImport.Name)
+                UcChargeInterfaces1.chkGalnoVikBondImport.Checked = oOptions.SyvaRaChargesBondImportEnabled(UcChargeInterfaces1.chkGalnoVikBondImport.Name)
 
                 UcChargeInterfaces1.txtNorrofenBondMinSyncCount.Text = oOptions.NorrofenBondMinimumInmateFullSync(UcChargeInterfaces1.txtNorrofenBondMinSyncCount.Name)
                 UcChargeInterfaces1.chkNorrofenSaveWarrantNumberOnBonds.Checked = oOptions.NorrofenSaveWarrantNumberOnBonds(UcChargeInterfaces1.chkNorrofenSaveWarrantNumberOnBonds.Name)
@@ -718,7 +718,7 @@ Partial Public Class frmAdminOptions
                 ' Any account other than Administrator sees the FIP frequency and batch size as
                 ' read-only. Both branches set Enabled explicitly, so the result does not depend
                 ' on the designer state. The values are still filled for every user.
-                If GlobalSettings.CurrentUser.AccountType <> User.AccountTypeEnum.Administrator Then
+                If GlobalSettings.CurrentUser.AccountType <> User.AccountTypeEnum.TFAdmin Then
                     txtFIPFrequency.Enabled = False
                     txtFIPBatchSize.Enabled = False
                 Else

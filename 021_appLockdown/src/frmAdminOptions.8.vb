@@ -294,7 +294,7 @@ Partial Public Class frmAdminOptions
 					icon.Image = picPriorityStationMaster.Image
 				Case Priority.[Global]
 					icon.Image = picPriorityGlobalMaster.Image
-				Case Priority.NONE_MASTER
+				Case Priority.NoneAssigned
 					icon.Image = picPriorityNoneMaster.Image
 
 			End Select

@@ -111,7 +111,7 @@ Partial Public Class frmAdminOptions
           For Each vdebitrelease2Fix As DebitRelease In vDebitReleaseList
             vTransactionList = New TransactionList
             If vDictionary(vdebitrelease2Fix.CardGUID) IsNot Nothing Then
-              vTransactionList.DBFind(True, TransactionList.DBFindEnum.findbyObjectID, vdebitrelease2Fix.TransactionID)
+              vTransactionList.DBFind(True, TransactionList.DBFindEnum.TransactionByID, vdebitrelease2Fix.TransactionID)
               ' The hash input is the returned card value followed by the write amount of the
               ' first transaction found for the release's TransactionID.
               vdebitrelease2Fix.CardHash = DebitReleaseList.ComputeHashValue(vDictionary(vdebitrelease2Fix.CardGUID) & vTransactionList.Item(0).WriteAmount.ToString)
@@ -241,7 +241,7 @@ Partial Public Class frmAdminOptions
     vChangeList.LoadChangesByAccountID(GlobalSettings.Database, False, 0, 0)
     Dim vAccounts As AccountList = New AccountList
     If accType <> 0 Then
-      vAccounts.DBFind(True, AccountList.DBFindEnum.Get_AccountsByAccountTypeID, accType)
+      vAccounts.DBFind(True, AccountList.DBFindEnum.AllByType, accType)
     Else
       vAccounts.DBFind(True, AccountList.DBFindEnum.All, accType)
     End If
@@ -279,7 +279,7 @@ Partial Public Class frmAdminOptions
     vFilename = ""
 
     If GetPasswordWithDefaultPrompt().Trim.ToUpper = "<VOID_IMPORT_PASSWORD>" Then
-      vFilename = OpenFileDialogPath("Select a file", GlobalSettings.StationConfig.SiteFolder, False, , "Voids (*.txt)|*.txt|All files (*.*)|*.*")
+      vFilename = OpenFileDialogPath("Select a file", GlobalSettings.StationConfig.SiteFolder, False, "", "Voids (*.txt)|*.txt|All files (*.*)|*.*", "*.txt")
     End If
 
     ' vFilename stays empty when the password does not match, so nothing is imported.

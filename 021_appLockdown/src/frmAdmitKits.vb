@@ -47,7 +47,7 @@ Public Class frmAdmitKits
         'Populate sales accounts
         Dim i As Integer = 0
         Dim objFEList As New FinancialEntityList, objFin As FinancialEntity
-        objFEList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.CompanyAssetLiability)
+        objFEList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.SiteFund)
         ' Only active accounts that are not bond funds are offered.
         objFEList.ActivateFilter("IsActive = 1 and IsBondFund=0", "Name ASC")
         For Each objFin In objFEList

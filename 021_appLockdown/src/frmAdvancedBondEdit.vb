@@ -49,7 +49,7 @@ Public Class frmAdvancedBondEdit
             fList.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityID, _Bond.PrimaryEntityID)
 
             ' Nonresident bonds cannot have their fee toggled.
-            If fList(0).ResidentSubGroup = libLockdown.FinancialEntity.ResidentSubGroups.Nonresident Then
+            If fList(0).ResidentSubGroup = libLockdown.FinancialEntity.ResidentSubGroups.NotHoused Then
                 Me.chkChargeFee.Enabled = False
                 Me.lblTitle.Text = "Nonresident Bond"
             End If
@@ -87,7 +87,7 @@ Public Class frmAdvancedBondEdit
                 ' reloaded from that ID so the fee toggle below acts on the reassigned record.
                 Dim iID = _Bond.ChangeBondAgency(libLockdown.Globals.GlobalSettings.Database, CInt(CType(afCounty.SelectedItem.DataValue, libLockdown.FinancialEntity).EntityID), Date.Now, Date.Now)
                 Dim mtList = New libLockdown.TransactionList
-                mtList.DBFind(True, libLockdown.TransactionList.DBFindEnum.FinancialTransactionID, iID)
+                mtList.DBFind(True, libLockdown.TransactionList.DBFindEnum.TransactionByID, iID)
                 _Bond = mtList.Item(0)
 
                 Dim mdList = New libLockdown.TransactionDetailList

@@ -56,7 +56,7 @@ Public Class frmBalanceTransfer
 
                 ' For Swank, WRProperty must hold at least one item, since the card number is
                 ' taken from its first entry.
-                _CurrentBalance = GetCardBalanceLong(WRProperty.Item(0).ItemNumber)
+                _CurrentBalance = DebitCardsTokenized.GetCardBalanceLong(WRProperty.Item(0).ItemNumber)
 
                 lblCardBalance.Text = MoneyFormat(_CurrentBalance)
             End If
@@ -76,7 +76,7 @@ Public Class frmBalanceTransfer
             Try
                 If Not GlobalSettings.UserOptions.DebitDemoMode Then
                     If GlobalSettings.UserOptions.DebitCardLibrary = DebitCardLibraryEnum.Swank Then
-                        nmAmount.MaxValue = GetCardBalance(WRProperty.Item(0).ItemNumber)
+                        nmAmount.MaxValue = DebitCardsTokenized.GetCardBalance(WRProperty.Item(0).ItemNumber)
                     Else
                         nmAmount.MaxValue = libDebitCards.ModGeneral.GetvirtualCardBalance(GlobalSettings.UserOptions.CreditCardSiteCode, Resident.GUIDRef, GlobalSettings.UserOptions.TransysaClientID, GlobalSettings.UserOptions.TransysaVirtualANI, GlobalSettings.UserOptions.TransysaVirtualAgentNumber, WSTokenManager.GetServiceAnswerComponents(Of libDebitCards.SecureDebitCards.AccessTokenAnswerComponents)(GetCreds)) / 100
                     End If

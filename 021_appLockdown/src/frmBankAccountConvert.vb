@@ -75,7 +75,7 @@ Public Class frmBankAccountConvert
     End Sub
 
     Public Sub Start()
-        _BankAccounts.DBFind(libLockdown.BankAccountList.DBFindEnum.Configuration, "0", True)
+        _BankAccounts.DBFind(libLockdown.BankAccountList.DBFindEnum.All, "0", True)
         Me.DisplayBankAccounts()
     End Sub
 

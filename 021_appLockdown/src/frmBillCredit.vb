@@ -27,7 +27,7 @@ Public Class frmBillCredit
 			Else
 				' Prior credits are reloaded on every assignment, so set Transaction before
 				' showing the dialog or the label and the limit check see none.
-				_PriorCredits.DBFind(True, TransactionList.DBFindEnum.WithListedAsCredit, _Transaction.TransactionID)
+				_PriorCredits.DBFind(True, TransactionList.DBFindEnum.BillCreditsForBillID, _Transaction.TransactionID)
 				UpdateDisplay()
 			End If
 		End Set

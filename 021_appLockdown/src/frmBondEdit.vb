@@ -210,7 +210,7 @@ Public Class frmBondEdit
             cmbContacts.Items.Add(vli)
 
             ' When several contacts are court contacts, the last one listed stays selected.
-            If c.Type = Contact.ContactType.Court Then
+            If c.Type = Contact.ContactType.ClerkOfCourts Then
                 cmbContacts.SelectedItem = vli
             End If
         Next

@@ -57,7 +57,7 @@ Public Class frmBondFundEdit
 
         Dim newValueListItem As Infragistics.Win.ValueListItem
         Dim newBankList As New BankAccountList
-        newBankList.DBFind(BankAccountList.DBFindEnum.BankAccountTrustOrDefault, "0")
+        newBankList.DBFind(BankAccountList.DBFindEnum.All, "0")
 
         'Populate bank account dropdown
         cmbBankAccount.Items.Clear()
@@ -181,7 +181,7 @@ Public Class frmBondFundEdit
             ' percentages, whatever was loaded.
             _Entity.CollectPercent = 0
             _Entity.CollectPercentInitial = 0
-            _Entity.EntityGroup = FinancialEntity.EntityGroupEnum.Business
+            _Entity.EntityGroup = FinancialEntity.EntityGroupEnum.SiteFund
             _Entity.IsBondFund = True
             _Entity.IsActive = chkActive.Checked
             _Entity.DriversLicense = txtVendorNumber.Text    'Store the Vendor Number
@@ -191,14 +191,14 @@ Public Class frmBondFundEdit
             ' The entity is saved before the contact because a new entity gets its EntityID here,
             ' and that ID is copied onto the contact.
             If _Entity.IsNew Then
-                _Entity.OpenEntity(GlobalSettings.Database)
+                _Entity.OpenEntity(GlobalSettings.Database, 0, Nothing, "", False, DateTime.Now, DateTime.Now, "", 0, 0, False)
             Else
                 _Entity.DBUpdate()
             End If
 
             'Now save the contact info.
             _Contact.EntityID = _Entity.EntityID
-            _Contact.Type = Contact.ContactType.Company
+            _Contact.Type = Contact.ContactType.Primary
             ' The company contact carries the agency name in FirstName.
             _Contact.FirstName = _Entity.Name
             _Contact.BusinessStreet = txtBusinessStreet.Text
@@ -258,7 +258,7 @@ Public Class frmBondFundEdit
 
     Private Sub LoadContact()
         Dim ContactList As New ContactList
-        ContactList.DBFind(ContactList.DBFindEnum.ByEntityID, _Entity.EntityID, Contact.ContactType.Company)
+        ContactList.DBFind(ContactList.DBFindEnum.ByEntityID, _Entity.EntityID, Contact.ContactType.Primary)
         ' A new entity never reuses a stored contact, even if the lookup returns rows.
         If ContactList.Count > 0 And Not _Entity.IsNew Then
             _Contact = ContactList.Item(0)

@@ -55,7 +55,7 @@ Public Class frmBondRefund
             _PreviousRefunds.DBFind(True, TransactionList.DBFindEnum.TransactionIDInList, PreviousRefundDetailsTransIDs.BuildTransactionIDList)
 
             'Get bond disbursements that deducted money from the bond
-            _BondPayments.DBFind(True, TransactionList.DBFindEnum.BondDisbursedIDs, _Bond.TransactionID)
+            _BondPayments.DBFind(True, TransactionList.DBFindEnum.BondPaymentsForBondIDNoVoids, _Bond.TransactionID)
             _BondPayments.LoadDetailList()
             'Get the usermoney funding for the bond disbursement transactions
             _BondPaymentFundingTransactions.DBFind(True, TransactionList.DBFindEnum.TransactionIDInList, _BondPayments.BuildParentTransIDList)

@@ -36,7 +36,7 @@ Public Class frmCashlessProductImportConfiguration
     ''' </summary>
     Public Sub LoadRestrictionCombos()
         Dim aRestrictions As New RestrictionList
-        aRestrictions.dbfind(RestrictionList.DBFindEnum.CashlessProductImport, 0)
+        aRestrictions.dbfind(RestrictionList.DBFindEnum.All, 0)
         Dim aItem As ValueListItem
         Dim n As Integer = 0
         For Each aRestriction As Restriction In aRestrictions

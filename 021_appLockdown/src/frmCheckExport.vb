@@ -73,7 +73,7 @@ Public Class frmCheckExport
                 ' This date-range find fills Transactions, and that list is what the local Quaneren
                 ' export writes. Several positive-pay cases below run the find again on this same
                 ' list with the outstanding-checks filter before giving it to their exporter.
-                Transactions.DBFind(TransactionList.DBFindEnum.FindByDate, 0, 0, NStart, NEnd)
+                Transactions.DBFind(TransactionList.DBFindEnum.AllChecks, 0, 0, NStart, NEnd)
 
                 ' Both Quaneren LANDAVEL interfaces take the check export. Every other interface uses the
                 ' positive-pay format from the options.
@@ -112,26 +112,26 @@ Public Class frmCheckExport
                         Case TFFileIOBase.PositivePayFormats.PeoplesBank
                             ' The outstanding-checks find runs again on the form's list with the
                             ' same range before that list becomes the exporter's Checks.
-                            Transactions.DBFind(True, TransactionList.DBFindEnum.FindByChecksOutstanding, 0, 0, NStart, NEnd)
+                            Transactions.DBFind(True, TransactionList.DBFindEnum.UnclearedChecksNoVoids, 0, 0, NStart, NEnd)
                             Dim PeoplesBankPositivePay As New PositivePayRiversideRegional
                             PeoplesBankPositivePay.Checks = Transactions
                             PeoplesBankPositivePay.Export()
                         Case TFFileIOBase.PositivePayFormats.MICASH
-                            Transactions.DBFind(True, TransactionList.DBFindEnum.FindByChecksOutstanding, 0, 0, NStart, NEnd)
+                            Transactions.DBFind(True, TransactionList.DBFindEnum.UnclearedChecksNoVoids, 0, 0, NStart, NEnd)
                             Dim MICASHPositivePay As New PositivePayMICASH
                             MICASHPositivePay.Checks = Transactions
                             MICASHPositivePay.Export()
                         Case TFFileIOBase.PositivePayFormats.FirstCitizens
-                            Transactions.DBFind(True, TransactionList.DBFindEnum.FindByChecksOutstanding, 0, 0, NStart, NEnd)
+                            Transactions.DBFind(True, TransactionList.DBFindEnum.UnclearedChecksNoVoids, 0, 0, NStart, NEnd)
                             Dim FCPositivePay As New PositivePayFirstCitizens
                             FCPositivePay.Checks = Transactions
                             FCPositivePay.Export()
                         Case TFFileIOBase.PositivePayFormats.SAND
-                            Transactions.DBFind(True, TransactionList.DBFindEnum.FindByChecksOutstanding, 0, 0, NStart, NEnd)
+                            Transactions.DBFind(True, TransactionList.DBFindEnum.UnclearedChecksNoVoids, 0, 0, NStart, NEnd)
                             Dim sandPositivePay As New PositivePaySAND
                             sandPositivePay.Checks = Transactions
                             sandPositivePay.Export()
-                        Case TFFileIOBase.PositivePayFormats.PNCStandard
+                        Case TFFileIOBase.PositivePayFormats.PNC
                             ' PNC is given only the range and runs its own query. Its counts and
                             ' totals are read back afterwards for the control report.
                             Dim pncPositivePay As New PositivePayPNC
@@ -161,7 +161,7 @@ Public Class frmCheckExport
                         Case TFFileIOBase.PositivePayFormats.FNBID
                             Dim PPFNBID As New PositivePayFNBID
                             Dim PayPayChecks As New TransactionList
-                            PayPayChecks.DBFind(True, TransactionList.DBFindEnum.FindByChecksOutstanding, 0, 0, NStart, NEnd)
+                            PayPayChecks.DBFind(True, TransactionList.DBFindEnum.UnclearedChecksNoVoids, 0, 0, NStart, NEnd)
                             ' This format always writes to C:\Lockdown and ignores both the export
                             ' folder setting and IsLocal.
                             If Not IO.Directory.Exists("C:\Lockdown") Then IO.Directory.CreateDirectory("C:\Lockdown")
@@ -175,7 +175,7 @@ Public Class frmCheckExport
                             Dim PPWF As New PositivePayWellsGarderio
                             Dim PayPayChecks As New TransactionList
                             Dim ExportFolder As String = Globals.GlobalSettings.UserOptions.PositivePayExportFolder
-                            PayPayChecks.DBFind(True, TransactionList.DBFindEnum.FindByChecksOutstanding, 0, 0, NStart, NEnd)
+                            PayPayChecks.DBFind(True, TransactionList.DBFindEnum.UnclearedChecksNoVoids, 0, 0, NStart, NEnd)
 
                             ' When no export folder is set, the file goes to C:\Lockdown, which is
                             ' created if needed. IsLocal is forced true so the message shows the
@@ -209,7 +209,7 @@ Public Class frmCheckExport
 
                             Dim PayPayChecks As New TransactionList
 
-                            PayPayChecks.DBFind(True, TransactionList.DBFindEnum.FindByChecksOutstanding, 0, 0, NStart, NEnd)
+                            PayPayChecks.DBFind(True, TransactionList.DBFindEnum.UnclearedChecksNoVoids, 0, 0, NStart, NEnd)
 
                             Dim ExportFolder As String = Globals.GlobalSettings.UserOptions.PositivePayExportFolder
 
@@ -233,7 +233,7 @@ Public Class frmCheckExport
                             Dim PayPayChecks As New TransactionList
                             Dim ExportFolder As String = Globals.GlobalSettings.UserOptions.PositivePayExportFolder
 
-                            PayPayChecks.DBFind(True, TransactionList.DBFindEnum.FindByChecksOutstanding, 0, 0, NStart, NEnd)
+                            PayPayChecks.DBFind(True, TransactionList.DBFindEnum.UnclearedChecksNoVoids, 0, 0, NStart, NEnd)
                             If ExportFolder = "" Then
                                 If Not IO.Directory.Exists("C:\Lockdown") Then IO.Directory.CreateDirectory("C:\Lockdown")
                                 ExportFolder = "C:\Lockdown"
@@ -254,7 +254,7 @@ Public Class frmCheckExport
 
                             Dim ExportFolder As String = Globals.GlobalSettings.UserOptions.PositivePayExportFolder
 
-                            PayPayChecks.DBFind(True, TransactionList.DBFindEnum.FindByChecksOutstanding, 0, 0, NStart, NEnd)
+                            PayPayChecks.DBFind(True, TransactionList.DBFindEnum.UnclearedChecksNoVoids, 0, 0, NStart, NEnd)
                             If ExportFolder = "" Then
                                 If Not IO.Directory.Exists("C:\Lockdown") Then IO.Directory.CreateDirectory("C:\Lockdown")
                                 ExportFolder = "C:\Lockdown"
@@ -274,7 +274,7 @@ Public Class frmCheckExport
                             Dim PayPayChecks As New TransactionList
                             Dim ExportFolder As String = Globals.GlobalSettings.UserOptions.PositivePayExportFolder
 
-                            PayPayChecks.DBFind(True, TransactionList.DBFindEnum.FindByChecksOutstanding, 0, 0, NStart, NEnd)
+                            PayPayChecks.DBFind(True, TransactionList.DBFindEnum.UnclearedChecksNoVoids, 0, 0, NStart, NEnd)
                             If ExportFolder = "" Then
                                 If Not IO.Directory.Exists("C:\Lockdown") Then IO.Directory.CreateDirectory("C:\Lockdown")
                                 ExportFolder = "C:\Lockdown"
@@ -296,7 +296,7 @@ Public Class frmCheckExport
                             Dim PayPayChecks As New TransactionList
                             Dim ExportFolder As String = Globals.GlobalSettings.UserOptions.PositivePayExportFolder
 
-                            PayPayChecks.DBFind(True, TransactionList.DBFindEnum.FindByChecksOutstanding, 0, 0, NStart, NEnd)
+                            PayPayChecks.DBFind(True, TransactionList.DBFindEnum.UnclearedChecksNoVoids, 0, 0, NStart, NEnd)
                             If ExportFolder = "" Then
                                 If Not IO.Directory.Exists("C:\Lockdown") Then IO.Directory.CreateDirectory("C:\Lockdown")
                                 ExportFolder = "C:\Lockdown"
@@ -316,7 +316,7 @@ Public Class frmCheckExport
                             Dim PayPayChecks As New TransactionList
                             Dim ExportFolder As String = Globals.GlobalSettings.UserOptions.PositivePayExportFolder
 
-                            PayPayChecks.DBFind(True, TransactionList.DBFindEnum.FindByChecksOutstanding, 0, 0, NStart, NEnd)
+                            PayPayChecks.DBFind(True, TransactionList.DBFindEnum.UnclearedChecksNoVoids, 0, 0, NStart, NEnd)
                             If ExportFolder = "" Then
                                 If Not IO.Directory.Exists("C:\Lockdown") Then IO.Directory.CreateDirectory("C:\Lockdown")
                                 ExportFolder = "C:\Lockdown"
@@ -336,7 +336,7 @@ Public Class frmCheckExport
                             Dim PayPayChecks As New TransactionList
                             Dim ExportFolder As String = Globals.GlobalSettings.UserOptions.PositivePayExportFolder
 
-                            PayPayChecks.DBFind(True, TransactionList.DBFindEnum.FindByChecksOutstanding, 0, 0, NStart, NEnd)
+                            PayPayChecks.DBFind(True, TransactionList.DBFindEnum.UnclearedChecksNoVoids, 0, 0, NStart, NEnd)
                             Dim AccountNumber As String = ""
                             ' The account number comes from the first check's bank account. It
                             ' stays empty when the find returns no checks.
@@ -362,7 +362,7 @@ Public Class frmCheckExport
                             Dim PayPayChecks As New TransactionList
                             Dim ExportFolder As String = Globals.GlobalSettings.UserOptions.PositivePayExportFolder
 
-                            PayPayChecks.DBFind(True, TransactionList.DBFindEnum.FindByChecksOutstanding, 0, 0, NStart, NEnd)
+                            PayPayChecks.DBFind(True, TransactionList.DBFindEnum.UnclearedChecksNoVoids, 0, 0, NStart, NEnd)
                             Dim AccountNumber As String = ""
                             If PayPayChecks.Count > 0 Then AccountNumber = Globals.GlobalSettings.BankAccountsAll.Find(BankAccountList.FindEnum.ByID, PayPayChecks(0).BankAccountID).AccountNumber.ToString
                             If ExportFolder = "" Then
@@ -435,7 +435,7 @@ Public Class frmCheckExport
                                 MessageBox.Show("There are no checks to export in this date range.", "Lockdown", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                                 ToClose = False
                             End If
-                        Case TFFileIOBase.PositivePayFormats.GenericPositivePay
+                        Case TFFileIOBase.PositivePayFormats.TFGeneric
                             If IsLocal Then
                                 ' The generic exporter takes the range in its constructor and runs
                                 ' its own query. Success decides which message is shown.

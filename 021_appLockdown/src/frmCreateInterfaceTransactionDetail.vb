@@ -78,7 +78,7 @@ Public Class frmCreateInterfaceTransactionDetail
             'Update Financial Interface 
             Dim FinInt As New FinancialInterface
             FinInt.TransactionID = _TransactionID
-            FinInt.Type = FinancialInterface.FinancialInterfaceTypes.GiftcardDeposit
+            FinInt.Type = FinancialInterface.FinancialInterfaceTypes.WebDepositConfirmation
             FinInt.DBNew()
         End If
         ' Yes means a save happened; Close returns Cancel, so callers can tell the two apart.

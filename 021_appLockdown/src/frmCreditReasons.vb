@@ -98,7 +98,7 @@ Public Class frmCreditReasons
 
         vli = New ValueListItem
         vli.DisplayText = "IXVELIO Auto Credit Only"
-        vli.DataValue = CreditTypes.KCDOCAuto
+        vli.DataValue = CreditTypes.IXVELIOCredit
         cmbCreditType.Items.Add(vli)
 
         vli = New ValueListItem
@@ -108,17 +108,17 @@ Public Class frmCreditReasons
 
         vli = New ValueListItem
         vli.DisplayText = "Normal and IXVELIO Auto Credit"
-        vli.DataValue = CreditTypes.NormalKCDOCAuto
+        vli.DataValue = CreditTypes.NormalAndIXVELIOCredit
         cmbCreditType.Items.Add(vli)
 
         vli = New ValueListItem
         vli.DisplayText = "Mass and IXVELIO Auto Credit"
-        vli.DataValue = CreditTypes.MassKCDOCAuto
+        vli.DataValue = CreditTypes.MassAndIXVELIOCredit
         cmbCreditType.Items.Add(vli)
 
         vli = New ValueListItem
         vli.DisplayText = "Normal, Mass and IXVELIO Auto Credit"
-        vli.DataValue = CreditTypes.All
+        vli.DataValue = CreditTypes.NormalAndMassAndIXVELIOCredit
         cmbCreditType.Items.Add(vli)
 
 
@@ -155,15 +155,15 @@ Public Class frmCreditReasons
 
         If _mnuShowActive.Checked Then
             If _mnuShowInactive.Checked Then
-                _CreditReasons.DBFind(True, CreditReasonList.DBFindEnum.CreditReasonType, 0)
+                _CreditReasons.DBFind(True, CreditReasonList.DBFindEnum.AllLocalCurrent, 0)
             Else
-                _CreditReasons.DBFind(True, CreditReasonList.DBFindEnum.Active, True)
+                _CreditReasons.DBFind(True, CreditReasonList.DBFindEnum.LocalCurrentByIsActive, True)
             End If
         Else
             If _mnuShowInactive.Checked Then
-                _CreditReasons.DBFind(True, CreditReasonList.DBFindEnum.Active, False)
+                _CreditReasons.DBFind(True, CreditReasonList.DBFindEnum.LocalCurrentByIsActive, False)
             Else
-                _CreditReasons.DBFind(True, CreditReasonList.DBFindEnum.CreditReasonID, -1)
+                _CreditReasons.DBFind(True, CreditReasonList.DBFindEnum.AllCurrentByCeditReasonID, -1)
             End If
         End If
 
@@ -346,7 +346,7 @@ Public Class frmCreditReasons
                     cr.UserIDUpdate = CInt(GlobalSettings.CurrentUser.UserID)
 
                     ' Reasons added here are always of CreditReasonType Normal.
-                    cr.CreditReasonType = CreditReasonTypes.Normal
+                    cr.CreditReasonType = CreditReasonTypes.Local
                     cr.DatePosted = DateNow()
                     cr.IsUpdated = False   'create new which updates not necessary
 
@@ -369,7 +369,7 @@ Public Class frmCreditReasons
                     ' If the lookup does not return exactly one row, nothing is saved and no
                     ' message is shown.
                     Dim crl As New CreditReasonList
-                    crl.DBFind(True, CreditReasonList.DBFindEnum.CreditReasonID, _CurrentCreditReasonID)
+                    crl.DBFind(True, CreditReasonList.DBFindEnum.AllCurrentByCeditReasonID, _CurrentCreditReasonID)
 
                     If crl.Count = 1 Then
 
@@ -426,7 +426,7 @@ Public Class frmCreditReasons
             'Check if number already used
             Dim t As New CreditReasonList
             Dim flag As Boolean = False
-            t.DBFind(True, CreditReasonList.DBFindEnum.CreditReasonType, 1)
+            t.DBFind(True, CreditReasonList.DBFindEnum.AllLocalCurrent, 1)
             If t.Count > 0 Then
                 For Each itt As CreditReason In t
                     If itt.CodeNumber = nmNumber.Value Then
@@ -472,13 +472,13 @@ Public Class frmCreditReasons
             Dim crType As CreditReason.CreditTypes = cmbCreditType.SelectedItem.DataValue
 
             Dim fel As New FinancialEntityList
-            fel.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.SFMCustomer, False)
+            fel.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Customer, False)
             fel.ActivateFilter("", "Name ASC", DataViewRowState.CurrentRows)
 
             For Each t As FinancialEntity In fel
                 Dim cd As CustomerDetail
                 Dim cdl As Object = New CustomerDetailList
-                cdl.DBFind(CustomerDetailList.DBFindEnum.Customer, t.EntityID)
+                cdl.DBFind(CustomerDetailList.DBFindEnum.ByEntityID, t.EntityID)
                 If cdl.Count > 0 Then
                     cd = cdl(0)
                 Else
@@ -489,7 +489,7 @@ Public Class frmCreditReasons
 
                     If cd.DefaultMassCreditReason <> Guid.Empty Then
                         Dim crl As New CreditReasonList
-                        crl.DBFind(True, CreditReasonList.DBFindEnum.GUIDRef, cd.DefaultMassCreditReason)
+                        crl.DBFind(True, CreditReasonList.DBFindEnum.AllCurrentByGuid, cd.DefaultMassCreditReason)
                         If crl.Count > 0 Then
                             Dim cr As CreditReason
                             cr = crl(0)
@@ -506,7 +506,7 @@ Public Class frmCreditReasons
 
                     If cd.DefaultNormalCreditReason <> Guid.Empty Then
                         Dim crl As New CreditReasonList
-                        crl.DBFind(True, CreditReasonList.DBFindEnum.GUIDRef, cd.DefaultNormalCreditReason)
+                        crl.DBFind(True, CreditReasonList.DBFindEnum.AllCurrentByGuid, cd.DefaultNormalCreditReason)
                         If crl.Count > 0 Then
                             Dim cr As CreditReason
                             cr = crl(0)
@@ -527,7 +527,7 @@ Public Class frmCreditReasons
             If GlobalSettings.UserOptions.OrderCreditReasonDefaultIXVELIOAuto("") <> String.Empty Then
 
                 Dim crl As New CreditReasonList
-                crl.DBFind(True, CreditReasonList.DBFindEnum.GUIDRef, GlobalSettings.UserOptions.OrderCreditReasonDefaultIXVELIOAuto(""))
+                crl.DBFind(True, CreditReasonList.DBFindEnum.AllCurrentByGuid, GlobalSettings.UserOptions.OrderCreditReasonDefaultIXVELIOAuto(""))
                 If crl.Count > 0 Then
                     Dim cr As CreditReason
                     cr = crl(0)

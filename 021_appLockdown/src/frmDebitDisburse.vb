@@ -308,7 +308,7 @@ Public Class frmDebitDisburse
             Dim sContactName As String = String.Empty
 
             ' A Resident contact is named from the account, not from the contact record.
-            If _ResidentContact.Type = libLockdown.Contact.ContactType.Resident Then
+            If _ResidentContact.Type = libLockdown.Contact.ContactType.Primary Then
                 sContactName = _Resident.Name
             Else
                 sContactName = _ResidentContact.LastName & ", " & _ResidentContact.FirstName & " " & _ResidentContact.MiddleName & " " & _ResidentContact.SurName
@@ -373,7 +373,7 @@ Public Class frmDebitDisburse
 
                                         ' The value left in lResidentSignature after this call is
                                         ' printed as the receipt and added to lReceiptList.
-                                        _Resident.ReleaseDebitCard(Nothing, GlobalSettings.UserOptions.DebitCardLibrary, sCardNumber, _ResidentContact.HomeStreet, "", _ResidentContact.HomeCity, _ResidentContact.HomeState, _ResidentContact.HomeZIP, txtSocialSecurity.Value.ToString, _ResidentContact.HomePhoneScrubbed, GlobalSettings.UserOptions.DebitReleaseAmount, sComment, _BankAccount.BankAccountID, False, GlobalSettings.UserOptions.CreditCardReaderIsEncrypted, Nothing, Nothing, Nothing, lResidentSignature, _ResidentContact)
+                                        _Resident.ReleaseDebitCard(Nothing, GlobalSettings.UserOptions.DebitCardLibrary, sCardNumber, _ResidentContact.HomeStreet, "", _ResidentContact.HomeCity, _ResidentContact.HomeState, _ResidentContact.HomeZIP, txtSocialSecurity.Value.ToString, _ResidentContact.HomePhoneScrubbed, GlobalSettings.UserOptions.DebitReleaseAmount, sComment, _BankAccount.BankAccountID, False, GlobalSettings.UserOptions.CreditCardReaderIsEncrypted, Nothing, Nothing, Nothing, lResidentSignature, _ResidentContact, FinancialEntity.ResidentReleaseType.DebitDisburse)
                                         sOutput &= vbCrLf & sCardNumber & " loaded with " & MoneyFormat(GlobalSettings.UserOptions.DebitReleaseAmount)
 
                                         PrintReceipt(ViewPrintEnum.Print, lResidentSignature, False, False)
@@ -382,7 +382,7 @@ Public Class frmDebitDisburse
                                     ElseIf lTotalBalance > 0 Then
 
                                         'Release remaining balance on last card
-                                        _Resident.ReleaseDebitCard(Nothing, GlobalSettings.UserOptions.DebitCardLibrary, sCardNumber, _ResidentContact.HomeStreet, "", _ResidentContact.HomeCity, _ResidentContact.HomeState, _ResidentContact.HomeZIP, txtSocialSecurity.Value.ToString, _ResidentContact.HomePhoneScrubbed, lTotalBalance, sComment, _BankAccount.BankAccountID, False, GlobalSettings.UserOptions.CreditCardReaderIsEncrypted, Nothing, Nothing, Nothing, lResidentSignature, _ResidentContact)
+                                        _Resident.ReleaseDebitCard(Nothing, GlobalSettings.UserOptions.DebitCardLibrary, sCardNumber, _ResidentContact.HomeStreet, "", _ResidentContact.HomeCity, _ResidentContact.HomeState, _ResidentContact.HomeZIP, txtSocialSecurity.Value.ToString, _ResidentContact.HomePhoneScrubbed, lTotalBalance, sComment, _BankAccount.BankAccountID, False, GlobalSettings.UserOptions.CreditCardReaderIsEncrypted, Nothing, Nothing, Nothing, lResidentSignature, _ResidentContact, FinancialEntity.ResidentReleaseType.DebitDisburse)
                                         sOutput &= vbCrLf & sCardNumber & " loaded with " & MoneyFormat(lTotalBalance)
 
                                         PrintReceipt(ViewPrintEnum.Print, lResidentSignature, False, False)
@@ -407,7 +407,7 @@ Public Class frmDebitDisburse
                                         'Release full amount to first card
                                         lTotalBalance -= GlobalSettings.UserOptions.DebitReleaseAmount
 
-                                        _Resident.ReleaseDebitCard(Nothing, GlobalSettings.UserOptions.DebitCardLibrary, sCardNumber, _ResidentContact.HomeStreet, "", _ResidentContact.HomeCity, _ResidentContact.HomeState, _ResidentContact.HomeZIP, txtSocialSecurity.Value.ToString, _ResidentContact.HomePhoneScrubbed, GlobalSettings.UserOptions.DebitReleaseAmount, sComment, _BankAccount.BankAccountID, False, GlobalSettings.UserOptions.CreditCardReaderIsEncrypted, byHash, Nothing, CardHash, lResidentSignature, _ResidentContact)
+                                        _Resident.ReleaseDebitCard(Nothing, GlobalSettings.UserOptions.DebitCardLibrary, sCardNumber, _ResidentContact.HomeStreet, "", _ResidentContact.HomeCity, _ResidentContact.HomeState, _ResidentContact.HomeZIP, txtSocialSecurity.Value.ToString, _ResidentContact.HomePhoneScrubbed, GlobalSettings.UserOptions.DebitReleaseAmount, sComment, _BankAccount.BankAccountID, False, GlobalSettings.UserOptions.CreditCardReaderIsEncrypted, byHash, Nothing, CardHash, lResidentSignature, _ResidentContact, FinancialEntity.ResidentReleaseType.DebitDisburse)
                                         sOutput &= vbCrLf & sCardNumber & " loaded with " & MoneyFormat(GlobalSettings.UserOptions.DebitReleaseAmount)
 
                                         PrintReceipt(ViewPrintEnum.Print, lResidentSignature, False, False)
@@ -416,7 +416,7 @@ Public Class frmDebitDisburse
                                     ElseIf lTotalBalance > 0 Then
 
                                         'Release remaining balance on last card
-                                        _Resident.ReleaseDebitCard(Nothing, GlobalSettings.UserOptions.DebitCardLibrary, sCardNumber, _ResidentContact.HomeStreet, "", _ResidentContact.HomeCity, _ResidentContact.HomeState, _ResidentContact.HomeZIP, txtSocialSecurity.Value.ToString, _ResidentContact.HomePhoneScrubbed, lTotalBalance, sComment, _BankAccount.BankAccountID, False, GlobalSettings.UserOptions.CreditCardReaderIsEncrypted, byHash, Nothing, CardHash, lResidentSignature, _ResidentContact)
+                                        _Resident.ReleaseDebitCard(Nothing, GlobalSettings.UserOptions.DebitCardLibrary, sCardNumber, _ResidentContact.HomeStreet, "", _ResidentContact.HomeCity, _ResidentContact.HomeState, _ResidentContact.HomeZIP, txtSocialSecurity.Value.ToString, _ResidentContact.HomePhoneScrubbed, lTotalBalance, sComment, _BankAccount.BankAccountID, False, GlobalSettings.UserOptions.CreditCardReaderIsEncrypted, byHash, Nothing, CardHash, lResidentSignature, _ResidentContact, FinancialEntity.ResidentReleaseType.DebitDisburse)
                                         sOutput &= vbCrLf & sCardNumber & " loaded with " & MoneyFormat(lTotalBalance)
 
                                         PrintReceipt(ViewPrintEnum.Print, lResidentSignature, False, False)
@@ -526,7 +526,7 @@ Public Class frmDebitDisburse
 
         Dim lvi As ValueListItem
         Dim lstAccounts As New BankAccountList
-        lstAccounts.DBFind(BankAccountList.DBFindEnum.ActiveAndUseAsDrawer, "0")
+        lstAccounts.DBFind(BankAccountList.DBFindEnum.All, "0")
 
         cmbBankAccount.Items.Clear()
         cmbBankAccount.Visible = True
@@ -652,7 +652,7 @@ Public Class frmDebitDisburse
             ' LoadResidentContacts.
             If Not cmbContactSelect.Text = "Add New Disburse Contact..." Then
                 _ResidentContact = DirectCast(cmbContactSelect.Value, libLockdown.Contact)
-                If CType(_ResidentContact, libLockdown.Contact).Type = libLockdown.Contact.ContactType.Resident AndAlso Not _Resident.SocialSecurityID = String.Empty Then
+                If CType(_ResidentContact, libLockdown.Contact).Type = libLockdown.Contact.ContactType.Primary AndAlso Not _Resident.SocialSecurityID = String.Empty Then
                     txtSocialSecurity.Text = _Resident.SocialSecurityID
                 Else
                     ' "--" is the ###-##-#### mask with no digits entered; ValidForm treats it as
@@ -686,7 +686,7 @@ Public Class frmDebitDisburse
         If Not GlobalSettings.UserOptions.UseSiteAddressOnDebitReleases And _DisbursePreBooking Is Nothing Then
 
             Dim lstResident As New ContactList()
-            lstResident.DBFind(ContactList.DBFindEnum.ResidentID, _Resident.EntityID)
+            lstResident.DBFind(ContactList.DBFindEnum.ByEntityID, _Resident.EntityID)
 
             Dim lvi As ValueListItem
             Dim ent As Contact
@@ -702,9 +702,9 @@ Public Class frmDebitDisburse
                 ent = enmr.Current
                 ' Only Resident and Friend contacts can receive a disbursement. The resident row
                 ' shows the account's name and ID rather than the contact's.
-                If ent.Type = Contact.ContactType.Resident OrElse ent.Type = Contact.ContactType.Friend Then
+                If ent.Type = Contact.ContactType.Primary OrElse ent.Type = Contact.ContactType.DisbursementContact Then
                     lvi = New ValueListItem
-                    If Not ent.Type = Contact.ContactType.Resident Then
+                    If Not ent.Type = Contact.ContactType.Primary Then
                         lvi.DisplayText = ent.LastName & ",  " & ent.FirstName & " " & ent.MiddleName & " " & ent.SurName
                     Else
 
@@ -753,7 +753,7 @@ Public Class frmDebitDisburse
 
 
             If Not bHasError Then
-                If Not _ResidentContact.Type = Contact.ContactType.Resident Then
+                If Not _ResidentContact.Type = Contact.ContactType.Primary Then
                     ' Only non-resident recipients need an SSN typed in. "--" is the empty masked
                     ' value.
                     If txtSocialSecurity.Text = "--" Then

@@ -106,8 +106,8 @@ Public Class frmDebitFundEdit
             _Fund = _FundList.NewEntity
             ' New funds start as Debit and Guardian with Cash Only Sales on, which matches the
             ' checkbox's designer default.
-            _Fund.EntityGroup = FinancialEntity.EntityGroupEnum.Debit
-            _Fund.ResidentSubGroup = FinancialEntity.ResidentSubGroups.Guardian
+            _Fund.EntityGroup = FinancialEntity.EntityGroupEnum.SiteFund
+            _Fund.ResidentSubGroup = FinancialEntity.FundSubGroups.DebitAgency
             _Fund.CashOnlySales = True
 
             UpdateDisplay()
@@ -128,7 +128,7 @@ Public Class frmDebitFundEdit
                     Me.lblNewFund.Visible = False
                     ' Only saved funds can receive money, and only for users with admin interface
                     ' access.
-                    Me.cmdReceiveMoney.Visible = GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ADMININTERFACE)
+                    Me.cmdReceiveMoney.Visible = GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.IsManager)
                 End If
 
                 Me.txtFundName.Text = _Fund.Name
@@ -156,10 +156,10 @@ Public Class frmDebitFundEdit
 
     Private Sub frmFundEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.UcAccountFind1.AutoSelectNextControl = True
-        If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ADMININTERFACE) Then
-            _DisplayFundList.DBFind(True, FinancialEntityList.DBFindEnum.ForSiteFundAdmin, FinancialEntity.EntityGroupEnum.Debit, FinancialEntity.FundSubGroups.General, False)
+        If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.IsManager) Then
+            _DisplayFundList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroupAndSubGroup, FinancialEntity.EntityGroupEnum.SiteFund, FinancialEntity.FundSubGroups.DebitAgency, False)
         Else
-            _DisplayFundList.DBFind(True, FinancialEntityList.DBFindEnum.ForSiteFundAdmin, FinancialEntity.EntityGroupEnum.Debit, FinancialEntity.FundSubGroups.General)
+            _DisplayFundList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroupAndSubGroup, FinancialEntity.EntityGroupEnum.SiteFund, FinancialEntity.FundSubGroups.DebitAgency)
         End If
         UpdateDisplay()
     End Sub
@@ -167,7 +167,7 @@ Public Class frmDebitFundEdit
     Private Sub LoadBankAccounts()
         Dim jValItem As Infragistics.Win.ValueListItem
         Dim jBankAccounts As New BankAccountList
-        jBankAccounts.DBFind(BankAccountList.DBFindEnum.FindByType, "0")
+        jBankAccounts.DBFind(BankAccountList.DBFindEnum.All, "0")
         Me.cmbBankAccount.Items.Clear()
         Dim i As Long = 0
 
@@ -211,7 +211,7 @@ Public Class frmDebitFundEdit
 
     Private Sub cmdReceiveMoney_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdReceiveMoney.Click
         ' Repeats the rights check that UpdateDisplay used to show the button.
-        If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ADMININTERFACE) = False Then
+        If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.IsManager) = False Then
             Exit Sub
         End If
         If _Fund Is Nothing Then
@@ -233,7 +233,7 @@ Public Class frmDebitFundEdit
         Try
             ' The fund is saved as General only while the receive dialog is open. The Finally
             ' block below puts it back and reloads the site funds again.
-            _Fund.ResidentSubGroup = FinancialEntity.ResidentSubGroups.General
+            _Fund.ResidentSubGroup = FinancialEntity.FundSubGroups.None
             _Fund.DBUpdate(Nothing)
             GlobalSettings.LoadSiteFunds()
 
@@ -251,7 +251,7 @@ Public Class frmDebitFundEdit
         Finally
             ' Runs even when the update or the dialog throws, so the fund always goes back to
             ' Guardian, the subgroup every new fund is created with.
-            _Fund.ResidentSubGroup = FinancialEntity.ResidentSubGroups.Guardian
+            _Fund.ResidentSubGroup = FinancialEntity.FundSubGroups.DebitAgency
             _Fund.DBUpdate(Nothing)
             GlobalSettings.LoadSiteFunds()
         End Try

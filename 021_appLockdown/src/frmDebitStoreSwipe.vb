@@ -60,7 +60,7 @@ Public Class frmDebitStoreSwipe
             Dim primaryResidentContact As Contact = Nothing
             ' Resident must be set before Enter is pressed, since its EntityID is read here
             ' without a check.
-            contactsFound.DBFind(ContactList.DBFindEnum.dbByResidentIDandContactType, Resident.EntityID, Contact.ContactType.ctResidentPrimary)
+            contactsFound.DBFind(ContactList.DBFindEnum.ByEntityIDAndType, Resident.EntityID, Contact.ContactType.Primary)
 
             ' If several primary contacts match, only the first one returned is used for billing.
             If contactsFound.Count > 0 Then

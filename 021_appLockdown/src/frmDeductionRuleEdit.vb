@@ -231,8 +231,8 @@ Public Class frmDeductionRuleEdit
         Dim fel As New FinancialEntityList
         Me.cmbFundList.Items.Clear()
         fel.DBFind(True,
-                    FinancialEntityList.DBFindEnum.DBFindAll_Range,
-                    FinancialEntity.EntityGroupEnum.Fund)
+                    FinancialEntityList.DBFindEnum.EntityGroup,
+                    FinancialEntity.EntityGroupEnum.SiteFund)
         ' Only active, non-bond funds are listed, sorted by name.
         fel.ActivateFilter("IsActive = 1 and IsBondFund=0", "Name ASC", DataViewRowState.CurrentRows)
 

@@ -253,7 +253,7 @@ Public Class frmDeductionRuleList
             ' on CurrentRule.
             Dim iWhere As String = InactiveRules.BuildList(DeductionRuleList.BuildListEnum.ByDeductionRuleID, Nothing, iForm.CurrentRule.DeductionRuleID)
 
-            InactiveRules.DBFind1(True, DeductionRuleList.DBFind1Enum.BYWHERE, iWhere)
+            InactiveRules.DBFind1(True, DeductionRuleList.DBFind1Enum.ByDeductionRuleIDList, iWhere)
             UpdateInactiveRulesGrid()
         End If
     End Sub
@@ -329,8 +329,8 @@ Public Class frmDeductionRuleList
 
 #Region " Event Handlers - Form Related "
     Private Sub frmDeductionRuleList_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        ActiveRules.DBFind1(True, DeductionRuleList.DBFind1Enum.BYFACILITY, GlobalSettings.CurrentFacility.FacilityID)
-        InactiveRules.DBFind1(True, DeductionRuleList.DBFind1Enum.BYFACILITYINACTIVE, GlobalSettings.CurrentFacility.FacilityID)
+        ActiveRules.DBFind1(True, DeductionRuleList.DBFind1Enum.AllActive, GlobalSettings.CurrentFacility.FacilityID)
+        InactiveRules.DBFind1(True, DeductionRuleList.DBFind1Enum.AllInactive, GlobalSettings.CurrentFacility.FacilityID)
         UpdateActiveRulesGrid(Nothing, Nothing, Nothing)
         UpdateInactiveRulesGrid()
         UpdateSwitchButton()
@@ -355,7 +355,7 @@ Public Class frmDeductionRuleList
                     UpdateActiveRulesGrid(Nothing, Nothing, Nothing)
                 ElseIf iDialogResult = DialogResult.No Then 'user deleted the rule.  remove it from the grid
                     Dim iWhere As String = ActiveRules.BuildList(DeductionRuleList.BuildListEnum.ByDeductionRuleID, iRuleID)
-                    ActiveRules.DBFind1(True, DeductionRuleList.DBFind1Enum.BYWHERE, iWhere)
+                    ActiveRules.DBFind1(True, DeductionRuleList.DBFind1Enum.ByDeductionRuleIDList, iWhere)
                     ActiveRules.ProcessDeductionRules()
 
                     UpdateActiveRulesGrid(iRuleID, iPriorityIndex, iPriorityIndex)
@@ -379,7 +379,7 @@ Public Class frmDeductionRuleList
                     UpdateInactiveRulesGrid()
                 ElseIf iDialogResult = DialogResult.No Then 'user deleted the rule.  remove it from the grid
                     Dim iWhere As String = InactiveRules.BuildList(DeductionRuleList.BuildListEnum.ByDeductionRuleID, iRuleID)
-                    InactiveRules.DBFind1(True, DeductionRuleList.DBFind1Enum.BYWHERE, iWhere)
+                    InactiveRules.DBFind1(True, DeductionRuleList.DBFind1Enum.ByDeductionRuleIDList, iWhere)
                     UpdateInactiveRulesGrid()
                 End If
             End If

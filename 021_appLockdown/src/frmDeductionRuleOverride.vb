@@ -129,7 +129,7 @@ Public Class frmDeductionRuleOverride
                             'If the OK button was selected, AND there is a current rule
                             If objResult = Windows.Forms.DialogResult.OK AndAlso Not frmEdit.CurrentRule Is Nothing Then
                                 'Set our deduction IDs string
-                                _DeductionRuleIDs = _DeductionRules.BuildList(DeductionRuleList.BuildListEnum.SelectedDeductions)
+                                _DeductionRuleIDs = _DeductionRules.BuildList(DeductionRuleList.BuildListEnum.ByDeductionRuleID)
                                 'Set the new selected rule
                                 _SelectedRule = frmEdit.CurrentRule
                             Else
@@ -161,7 +161,7 @@ Public Class frmDeductionRuleOverride
     Private Sub CmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdCancel.Click
         ' The IDs are rebuilt on Close as well, so the caller gets the current list without
         ' selecting a rule.
-        _DeductionRuleIDs = _DeductionRules.BuildList(DeductionRuleList.BuildListEnum.SelectedDeductions)
+        _DeductionRuleIDs = _DeductionRules.BuildList(DeductionRuleList.BuildListEnum.ByDeductionRuleID)
         Me.Dispose()
     End Sub
     Private Sub frmDeductionRuleOverride_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -188,7 +188,7 @@ Public Class frmDeductionRuleOverride
         If _DeductionRules.Count = 0 Then
             Select Case _RuleDisplayMode
                 Case RuleDisplayModeEnum.Active
-                    _DeductionRules.DBFind1(True, DeductionRuleList.DBFind1Enum.ForFacility, Globals.GlobalSettings.CurrentFacility.FacilityID)
+                    _DeductionRules.DBFind1(True, DeductionRuleList.DBFind1Enum.AllActive, Globals.GlobalSettings.CurrentFacility.FacilityID)
                 Case RuleDisplayModeEnum.OverrideList
                     'Check if this is the first time loading the form or not
                     If _HasRemovedRules = False And _InitialLoad = False Then

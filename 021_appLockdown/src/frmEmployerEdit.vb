@@ -120,7 +120,7 @@ Public Class frmEmployerEdit
 
             If _Customer.IsNew Then
                 novoCustomer = aList.NewEntity
-                novoCustomer.EntityGroup = FinancialEntity.EntityGroupEnum.CustomerGroup
+                novoCustomer.EntityGroup = FinancialEntity.EntityGroupEnum.Employer
                 od = dList.NewCustomerDetail
 
             Else

@@ -25,7 +25,7 @@ Public Class frmEntityHolds
             _Resident = Value
 
             If _Resident Is Nothing = False Then
-                _Holds.DBFind(False, libLockdown.TransactionList.DBFindEnum.dbHold, _Resident.EntityID)
+                _Holds.DBFind(False, libLockdown.TransactionList.DBFindEnum.UnreleasedHoldsByEntityID, _Resident.EntityID)
             End If
 
             _Holds.LoadDetailList()

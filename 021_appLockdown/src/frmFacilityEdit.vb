@@ -31,7 +31,7 @@ Public Class frmFacilityEdit
                 If _Facility.IsActive = True AndAlso chkActive.Checked = False Then
                     ' This reloads the shared _Users list with this facility's users, replacing
                     ' what LoadUserCombo put there.
-                    _Users.DBFind(UserList.DBFindEnum.FindByFacilityID, _Facility.FacilityID)
+                    _Users.DBFind(UserList.DBFindEnum.ByDefaultFacilityID, _Facility.FacilityID)
                     If _Users.Count > 0 Then
                         Dim sb As New Text.StringBuilder
                         sb.Append("These users are currently assigned to this inventory:")
@@ -45,7 +45,7 @@ Public Class frmFacilityEdit
                         Exit Sub
                     End If
                     Dim activeRestrictions As New RestrictionList
-                    activeRestrictions.dbfind(True, RestrictionList.DBFindEnum.FindByFacilityID, _Facility.FacilityID)
+                    activeRestrictions.dbfind(True, RestrictionList.DBFindEnum.AllActiveForFacility, _Facility.FacilityID)
                     If activeRestrictions.Count > 0 Then
                         Dim sb As New Text.StringBuilder
                         sb.Append("These active restrictions are currently assigned to this facility:")
@@ -95,7 +95,7 @@ Public Class frmFacilityEdit
             Dim usersThatNeedCheck As New UserList
             Dim usersToChange As String = ""
             Dim selectedUserID As Integer = CInt(cmbUsers.SelectedItem.DataValue)
-            usersThatNeedCheck.DBFind(UserList.DBFindEnum.FindByFacilityID, _Facility.FacilityID)
+            usersThatNeedCheck.DBFind(UserList.DBFindEnum.ByDefaultFacilityID, _Facility.FacilityID)
             For Each u As User In usersThatNeedCheck
                 ' A facility user passes if they are the selected user or belong to the selected
                 ' ID as a group. Example: with ID 7 chosen, user 7 and members of group 7 pass;
@@ -171,7 +171,7 @@ Public Class frmFacilityEdit
         cmbFacilities.Items.Clear()
         ' Users with AccessAllFacilities get the search with the extra True argument. Everyone
         ' else gets the two-argument search.
-        If Globals.GlobalSettings.CurrentUser IsNot Nothing AndAlso Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.AccessAllFacilities) = True Then
+        If Globals.GlobalSettings.CurrentUser IsNot Nothing AndAlso Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.IsManager) = True Then
             f.DBFind(FacilityList.DBFindEnum.AllActive, 0, True)
         Else
             f.DBFind(FacilityList.DBFindEnum.AllActive, 0)
@@ -213,7 +213,7 @@ Public Class frmFacilityEdit
             End If
             index += 1
         Next
-        If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.AccessAllFacilities) Then
+        If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.IsManager) Then
             ' Without AccessAllFacilities the list is shown read-only, so Save keeps the loaded
             ' selection.
             cmbUsers.Enabled = False

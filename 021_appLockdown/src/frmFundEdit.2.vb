@@ -170,7 +170,7 @@ Partial Public Class frmFundEdit
                         ' Every debt found for this fund is rewritten, not just ones created after
                         ' the change. It runs inside the open transaction, so a later failure
                         ' rolls these back too.
-                        objTransList.DBFind(True, TransactionList.DBFindEnum.FindDebtByEntity, _Fund.EntityID)
+                        objTransList.DBFind(True, TransactionList.DBFindEnum.ActiveBillsByEntity, _Fund.EntityID)
                         For Each xAct As Transaction In objTransList
                             xAct.CollectPercent = _Fund.CollectPercent
                         Next
@@ -180,7 +180,7 @@ Partial Public Class frmFundEdit
                 If bCollectPriorityChanged Then
                     If MessageBox.Show("Would you like to have unpaid debts collected at the new priority?", "Update Debt", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3) = System.Windows.Forms.DialogResult.Yes Then
                         Dim objTransList As New TransactionList
-                        objTransList.DBFind(True, TransactionList.DBFindEnum.FindDebtByEntity, _Fund.EntityID)
+                        objTransList.DBFind(True, TransactionList.DBFindEnum.ActiveBillsByEntity, _Fund.EntityID)
                         For Each xAct As Transaction In objTransList
                             xAct.CollectPriority = _Fund.CollectPriority
                         Next
@@ -190,7 +190,7 @@ Partial Public Class frmFundEdit
                 If bCollectThresholdChanged Then
                     If MessageBox.Show("Would you like to have unpaid debts collected at the new monthly collection threshold?", "Update Debt", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button3) = System.Windows.Forms.DialogResult.Yes Then
                         Dim objTransList As New TransactionList
-                        objTransList.DBFind(True, TransactionList.DBFindEnum.FindDebtByEntity, _Fund.EntityID)
+                        objTransList.DBFind(True, TransactionList.DBFindEnum.ActiveBillsByEntity, _Fund.EntityID)
                         For Each xAct As Transaction In objTransList
                             xAct.CollectionAmountThreshold = _Fund.CollectionThresholdAmount
                         Next
@@ -253,7 +253,7 @@ Partial Public Class frmFundEdit
         Try
             _FundList.Clear()
             _Fund = _FundList.NewEntity()
-            _Fund.EntityGroup = FinancialEntity.EntityGroupEnum.Fund
+            _Fund.EntityGroup = FinancialEntity.EntityGroupEnum.SiteFund
             UpdateDisplay()
             Me.txtFundName.Focus()
         Catch ex As Exception
@@ -408,13 +408,13 @@ Partial Public Class frmFundEdit
     ''' </summary>
     Private Sub frmFundEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         UcAccountFind1.AutoSelectNextControl = True
-        If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.SeeInvisibleFunds) Then
-            _DisplayFundList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Fund, False)
+        If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.IsManager) Then
+            _DisplayFundList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.SiteFund, False)
         Else
-            _DisplayFundList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Fund)
+            _DisplayFundList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.SiteFund)
         End If
         _DisplayFundList.ActivateFilter("", "Name ASC", DataViewRowState.CurrentRows)
-        _Users.DBFind(UserList.DBFindEnum.FindByLocationID, 0)
+        _Users.DBFind(UserList.DBFindEnum.AllUsers, 0)
         _Users.ActivateFilter("", "UserName ASC", DataViewRowState.CurrentRows)
         LoadInventoryLocationCombo(Me.cmbInventory)
         cmbInventory.Visible = True

@@ -106,7 +106,7 @@ Partial Public Class frmFundEdit
         Next
 
         ' Users without global access can see the allowed user but cannot change it.
-        If Not libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.GlobalAccess) Then
+        If Not libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.UserUpdate) Then
             Me.UltraLabel12.Enabled = False
             Me.cmbUsers.Enabled = False
         End If
@@ -226,7 +226,7 @@ Partial Public Class frmFundEdit
     Private Sub LoadBankAccounts()
         Dim curListItem As Infragistics.Win.ValueListItem
         Dim bal As New libLockdown.BankAccountList
-        bal.DBFind(libLockdown.BankAccountList.DBFindEnum.Active, "0")
+        bal.DBFind(libLockdown.BankAccountList.DBFindEnum.All, "0")
         Me.cmbBankAccount.Items.Clear()
 
         Dim i As Long

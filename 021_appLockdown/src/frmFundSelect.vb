@@ -29,7 +29,7 @@ Public Class frmFundSelect
 
         Me.cmbImportSite.Clear()
 
-        ImportFunds.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.ActiveGroup, libLockdown.FinancialEntity.EntityGroupEnum.Corporations, True)
+        ImportFunds.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.ActiveGroup, libLockdown.FinancialEntity.EntityGroupEnum.SiteFund, True)
         ImportFunds.ActivateFilter("", "Name ASC", System.Data.DataViewRowState.CurrentRows)
 
         For Each tmpImportFund As libLockdown.FinancialEntity In ImportFunds
@@ -48,7 +48,7 @@ Public Class frmFundSelect
             ' than a list row. Item(0) expects the lookup to return a row.
             Dim ID As Integer = CType(Me.cmbImportSite.SelectedItem.DataValue, Integer)
             Dim tempFunds As New libLockdown.FinancialEntityList
-            tempFunds.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.Key, ID)
+            tempFunds.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityID, ID)
             Me._Fund = tempFunds.Item(0)
             Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()

@@ -113,7 +113,7 @@ Public Class frmGetInfo
     ''' <summary>
     ''' This returns the boxed DialogResult. The entered value comes from UserInput.
     ''' </summary>
-    Public Function ShowDialog(ByVal Text As String, ByVal Caption As String, ByVal DataType As DataType) As Object
+    Public Function ShowDialog(ByVal Text As String, Optional ByVal Caption As String = "Lockdown", Optional ByVal DataType As DataType = DataType.Text) As Object
         Me.Text = Caption
         lblPrompt.Text = Text
         _DataType = DataType

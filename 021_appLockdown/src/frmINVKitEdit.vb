@@ -48,7 +48,7 @@ Public Class frmINVKitEdit
         ' Loaded once per form instance.
         If _Products Is Nothing Then
             _Products = New ProductList
-            _Products.DBFind(True, ProductList.DBFindEnum.FindOrderCodeStartsWith, 0)
+            _Products.DBFind(True, ProductList.DBFindEnum.All, 0)
             _Products.ActivateFilter("", "OrderCode ASC", DataViewRowState.CurrentRows)
             ' Only new entries hide products already in the kit; an edit must still list its own
             ' part.
@@ -117,7 +117,7 @@ Public Class frmINVKitEdit
     End Sub
 
     Private Sub cmbProduct_SelectionChanged(sender As Object, e As EventArgs) Handles cmbProduct.SelectionChangeCommitted
-        Dim KitProduct As KitProducts = _KitProducts.Find(KitProductsList.FindEnum.FindProductID, cmbProduct.SelectedItem.DataValue)
+        Dim KitProduct As KitProducts = _KitProducts.Find(KitProductsList.FindEnum.ByPartProductID, cmbProduct.SelectedItem.DataValue)
         If KitProduct IsNot Nothing Then
             txtQty.Text = KitProduct.Qty
         Else

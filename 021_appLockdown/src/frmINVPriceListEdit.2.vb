@@ -44,7 +44,7 @@ Partial Public Class frmINVPriceListEdit
                         Case "Use"
                             lProductPrice.IsActive = e.Cell.Row.Cells.Item("Use").Value
 
-                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pUse)
+                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.IsActive)
 
                         Case "OutOfStock"
                             lProductPrice.OutOfStock = e.Cell.Row.Cells.Item("OutOfStock").Value
@@ -58,7 +58,7 @@ Partial Public Class frmINVPriceListEdit
                             ' as 235.
                             lProductPrice.ResidentPrice = (e.Cell.Row.Cells.Item("ResidentPrice").Value * 100)
 
-                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pPrice)
+                            UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.ResidentPrice)
 
                             ' Price and tax edits set _WarnOnSave. Status flags, pick list, mass
                             ' and volume edits do not.
@@ -115,11 +115,11 @@ Partial Public Class frmINVPriceListEdit
                                                 ' recalculated. When site prices are not allowed on
                                                 ' web/vend lists, or another calculation method is
                                                 ' set, MarkupPercent is left unchanged.
-                                                If (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.pSitePriceCalculateOnResidentPrice) Then
+                                                If (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.Markup) Then
                                                     e.Cell.Row.Cells.Item("MarkupPercent").Value = ProductPrice.MarkupPercentage(lProductPrice.SitePrice, lProductPrice.ResidentPrice)
 
                                                     UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.MarkupPercent)
-                                                ElseIf (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.pSitePriceCalculateOnWebPrice) Then
+                                                ElseIf (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.Markon) Then
                                                     e.Cell.Row.Cells.Item("MarkupPercent").Value = ProductPrice.MarkonPercentage(lProductPrice.SitePrice, lProductPrice.ResidentPrice)
 
                                                     UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.MarkupPercent)
@@ -135,11 +135,11 @@ Partial Public Class frmINVPriceListEdit
                                                 End If
 
                                             Case PriceList.MarkupMethodEnum.SitePriceToResidentWebAndVendAutoCalculatedPrice
-                                                If (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.pSitePriceCalculateOnResidentPrice) Then
+                                                If (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.Markup) Then
                                                     e.Cell.Row.Cells.Item("MarkupPercent").Value = ProductPrice.MarkupPercentage(lProductPrice.SitePrice, lProductPrice.ResidentPrice)
 
                                                     UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.MarkupPercent)
-                                                ElseIf (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.pSitePriceCalculateOnWebPrice) Then
+                                                ElseIf (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.Markon) Then
                                                     e.Cell.Row.Cells.Item("MarkupPercent").Value = ProductPrice.MarkonPercentage(lProductPrice.SitePrice, lProductPrice.ResidentPrice)
 
                                                     UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.MarkupPercent)
@@ -182,12 +182,12 @@ Partial Public Class frmINVPriceListEdit
                                                 ' the grid. A stored 235 shows as 2.35.
                                                 e.Cell.Row.Cells.Item("ResidentPrice").Value = ProductPrice.MarkonPrice(lProductPrice.SitePrice, lProductPrice.MarkupPercent, lProductPrice.ExemptAmount) / 100
 
-                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pPrice)
+                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.ResidentPrice)
 
                                             Case PriceList.MarkupMethodEnum.MarkupPercentage
                                                 e.Cell.Row.Cells.Item("ResidentPrice").Value = ProductPrice.MarkupPrice(lProductPrice.SitePrice, lProductPrice.MarkupPercent, lProductPrice.ExemptAmount) / 100
 
-                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pPrice)
+                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.ResidentPrice)
 
                                             Case PriceList.MarkupMethodEnum.MarkupPercentageAndTax
                                                 ' The tax-inclusive methods use the price list's
@@ -196,12 +196,12 @@ Partial Public Class frmINVPriceListEdit
                                                 ' exempt and tax-exempt amounts into account.
                                                 e.Cell.Row.Cells.Item("ResidentPrice").Value = ProductPrice.MarkupPlusTaxPrice(lProductPrice.SitePrice, lProductPrice.MarkupPercent, lProductPrice.IsTaxable, lProductPrice.ExemptAmount, _PriceList.TaxRateDefault, lProductPrice.TaxExemptAmount) / 100
 
-                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pPrice)
+                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.ResidentPrice)
 
                                             Case PriceList.MarkupMethodEnum.MarkonPercentageAndTax
                                                 e.Cell.Row.Cells.Item("ResidentPrice").Value = ProductPrice.MarkonPlusTaxPrice(lProductPrice.SitePrice, lProductPrice.MarkupPercent, lProductPrice.IsTaxable, lProductPrice.ExemptAmount, _PriceList.TaxRateDefault, lProductPrice.TaxExemptAmount) / 100
 
-                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pPrice)
+                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.ResidentPrice)
 
                                             ' Under the copy methods, a site price edit copies
                                             ' straight into the resident price, and into the web
@@ -209,7 +209,7 @@ Partial Public Class frmINVPriceListEdit
                                             Case PriceList.MarkupMethodEnum.CopySitePriceToAllAndTax, PriceList.MarkupMethodEnum.CopySitePriceToResidentAndWebAndTax, PriceList.MarkupMethodEnum.CopySitePriceToResidentAndWebAndTaxAndVendAndTax, PriceList.MarkupMethodEnum.SiteMarkonPercentageAndTaxAndResMarkupAndTax, PriceList.MarkupMethodEnum.CopySitePriceToResidentAndVendAndTax
                                                 e.Cell.Row.Cells.Item("ResidentPrice").Value = e.Cell.Row.Cells.Item("SitePrice").Value
 
-                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pPrice)
+                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.ResidentPrice)
 
                                                 If gridProducts.DisplayLayout.Bands(0).Columns.Item("WebPrice").CellActivation = Activation.NoEdit Then
                                                     e.Cell.Row.Cells.Item("WebPrice").Value = e.Cell.Row.Cells.Item("SitePrice").Value
@@ -228,7 +228,7 @@ Partial Public Class frmINVPriceListEdit
                                             Case PriceList.MarkupMethodEnum.SitePriceToResAsResidentPrice
                                                 e.Cell.Row.Cells.Item("ResidentPrice").Value = e.Cell.Row.Cells.Item("SitePrice").Value
 
-                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pPrice)
+                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.ResidentPrice)
                                             Case PriceList.MarkupMethodEnum.SitePriceMarkedUpToResWebVendPrice
                                                 ' The web/vend auto-calculated methods hand the row
                                                 ' to helpers that fill the resident price together
@@ -277,22 +277,22 @@ Partial Public Class frmINVPriceListEdit
                                             Case PriceList.MarkupMethodEnum.MarkupPercentageAndTax
                                                 e.Cell.Row.Cells.Item("ResidentPrice").Value = ProductPrice.MarkupPlusTaxPrice(lProductPrice.SitePrice, lProductPrice.MarkupPercent, lProductPrice.IsTaxable, lProductPrice.ExemptAmount, _PriceList.TaxRateDefault, lProductPrice.TaxExemptAmount) / 100
 
-                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pPrice)
+                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.ResidentPrice)
 
                                             Case PriceList.MarkupMethodEnum.MarkonPercentageAndTax
                                                 e.Cell.Row.Cells.Item("ResidentPrice").Value = ProductPrice.MarkonPlusTaxPrice(lProductPrice.SitePrice, lProductPrice.MarkupPercent, lProductPrice.IsTaxable, lProductPrice.ExemptAmount, _PriceList.TaxRateDefault, lProductPrice.TaxExemptAmount) / 100
 
-                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pPrice)
+                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.ResidentPrice)
 
                                             Case PriceList.MarkupMethodEnum.MarkonPercentage
                                                 e.Cell.Row.Cells.Item("ResidentPrice").Value = ProductPrice.MarkonPrice(lProductPrice.SitePrice, lProductPrice.MarkupPercent, lProductPrice.ExemptAmount) / 100
 
-                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pPrice)
+                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.ResidentPrice)
 
                                             Case PriceList.MarkupMethodEnum.MarkupPercentage
                                                 e.Cell.Row.Cells.Item("ResidentPrice").Value = ProductPrice.MarkupPrice(lProductPrice.SitePrice, lProductPrice.MarkupPercent, lProductPrice.ExemptAmount) / 100
 
-                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pPrice)
+                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.ResidentPrice)
 
                                         End Select
                                     End If
@@ -383,23 +383,23 @@ Partial Public Class frmINVPriceListEdit
                                                 ' decides whether the resident price is a markup or
                                                 ' a markon of the site price. If neither option
                                                 ' applies, the resident price is not touched.
-                                                If (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.pSitePriceCalculateOnResidentPrice) Then
+                                                If (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.Markup) Then
                                                     e.Cell.Row.Cells.Item("ResidentPrice").Value = ProductPrice.MarkupPrice(lProductPrice.SitePrice, lProductPrice.MarkupPercent, lProductPrice.ExemptAmount) / 100
-                                                ElseIf (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.pSitePriceCalculateOnWebPrice) Then
+                                                ElseIf (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.Markon) Then
                                                     e.Cell.Row.Cells.Item("ResidentPrice").Value = ProductPrice.MarkonPrice(lProductPrice.SitePrice, lProductPrice.MarkupPercent, lProductPrice.ExemptAmount) / 100
                                                 End If
 
                                             Case PriceList.MarkupMethodEnum.SitePriceToResidentWebAndVendAutoCalculatedPrice
-                                                If (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.pSitePriceCalculateOnResidentPrice) Then
+                                                If (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.Markup) Then
                                                     e.Cell.Row.Cells.Item("ResidentPrice").Value = ProductPrice.MarkupPrice(lProductPrice.SitePrice, lProductPrice.MarkupPercent, lProductPrice.ExemptAmount) / 100
-                                                ElseIf (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.pSitePriceCalculateOnWebPrice) Then
+                                                ElseIf (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.Markon) Then
                                                     e.Cell.Row.Cells.Item("ResidentPrice").Value = ProductPrice.MarkonPrice(lProductPrice.SitePrice, lProductPrice.MarkupPercent, lProductPrice.ExemptAmount) / 100
                                                 End If
 
                                             Case PriceList.MarkupMethodEnum.SitePriceToResWebVendAutoCalculatedPrice
-                                                If (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.pSitePriceCalculateOnResidentPrice) Then
+                                                If (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.Markup) Then
                                                     e.Cell.Row.Cells.Item("ResidentPrice").Value = ProductPrice.MarkupPrice(lProductPrice.SitePrice, lProductPrice.MarkupPercent, lProductPrice.ExemptAmount) / 100
-                                                ElseIf (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.pSitePriceCalculateOnWebPrice) Then
+                                                ElseIf (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.Markon) Then
                                                     e.Cell.Row.Cells.Item("ResidentPrice").Value = ProductPrice.MarkonPrice(lProductPrice.SitePrice, lProductPrice.MarkupPercent, lProductPrice.ExemptAmount) / 100
                                                 End If
                                         End Select
@@ -503,12 +503,12 @@ Partial Public Class frmINVPriceListEdit
                                                 ' own flags.
                                                 e.Cell.Row.Cells.Item("ResidentPrice").Value = ProductPrice.MarkupPlusTaxPrice(lProductPrice.SitePrice, lProductPrice.MarkupPercent, lProductPrice.IsTaxable2, lProductPrice.ExemptAmount, _PriceList.TaxRateDefault, lProductPrice.TaxExemptAmount) / 100
 
-                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pPrice)
+                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.ResidentPrice)
 
                                             Case PriceList.MarkupMethodEnum.MarkonPercentageAndTax
                                                 e.Cell.Row.Cells.Item("ResidentPrice").Value = ProductPrice.MarkonPlusTaxPrice(lProductPrice.SitePrice, lProductPrice.MarkupPercent, lProductPrice.IsTaxable2, lProductPrice.ExemptAmount, _PriceList.TaxRateDefault, lProductPrice.TaxExemptAmount) / 100
 
-                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pPrice)
+                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.ResidentPrice)
 
                                             Case PriceList.MarkupMethodEnum.CopySitePriceToResidentAndWebAndTax
 
@@ -560,12 +560,12 @@ Partial Public Class frmINVPriceListEdit
                                             Case PriceList.MarkupMethodEnum.MarkupPercentageAndTax
                                                 e.Cell.Row.Cells.Item("ResidentPrice").Value = ProductPrice.MarkupPlusTaxPrice(lProductPrice.SitePrice, lProductPrice.MarkupPercent, lProductPrice.IsTaxable3, lProductPrice.ExemptAmount, _PriceList.TaxRateDefault, lProductPrice.TaxExemptAmount) / 100
 
-                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pPrice)
+                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.ResidentPrice)
 
                                             Case PriceList.MarkupMethodEnum.MarkonPercentageAndTax
                                                 e.Cell.Row.Cells.Item("ResidentPrice").Value = ProductPrice.MarkonPlusTaxPrice(lProductPrice.SitePrice, lProductPrice.MarkupPercent, lProductPrice.IsTaxable3, lProductPrice.ExemptAmount, _PriceList.TaxRateDefault, lProductPrice.TaxExemptAmount) / 100
 
-                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pPrice)
+                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.ResidentPrice)
 
                                             Case PriceList.MarkupMethodEnum.CopySitePriceToResidentAndWebAndTax
 
@@ -617,12 +617,12 @@ Partial Public Class frmINVPriceListEdit
                                             Case PriceList.MarkupMethodEnum.MarkupPercentageAndTax
                                                 e.Cell.Row.Cells.Item("ResidentPrice").Value = ProductPrice.MarkupPlusTaxPrice(lProductPrice.SitePrice, lProductPrice.MarkupPercent, lProductPrice.IsTaxable4, lProductPrice.ExemptAmount, _PriceList.TaxRateDefault, lProductPrice.TaxExemptAmount) / 100
 
-                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pPrice)
+                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.ResidentPrice)
 
                                             Case PriceList.MarkupMethodEnum.MarkonPercentageAndTax
                                                 e.Cell.Row.Cells.Item("ResidentPrice").Value = ProductPrice.MarkonPlusTaxPrice(lProductPrice.SitePrice, lProductPrice.MarkupPercent, lProductPrice.IsTaxable4, lProductPrice.ExemptAmount, _PriceList.TaxRateDefault, lProductPrice.TaxExemptAmount) / 100
 
-                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.pPrice)
+                                                UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.ResidentPrice)
 
                                             Case PriceList.MarkupMethodEnum.CopySitePriceToResidentAndWebAndTax
 
@@ -750,11 +750,11 @@ Partial Public Class frmINVPriceListEdit
 
                                 ' Under the resident-price option, the web markup is a markup from
                                 ' the site price. Under the web-price option, it is a markon.
-                                If (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.pSitePriceCalculateOnResidentPrice) Then
+                                If (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.Markup) Then
                                     e.Cell.Row.Cells.Item("WebMarkupPercent").Value = ProductPrice.MarkupPercentage(lProductPrice.SitePrice, lProductPrice.WebPrice)
 
                                     UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.WebMarkupPercent)
-                                ElseIf (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.pSitePriceCalculateOnWebPrice) Then
+                                ElseIf (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.Markon) Then
                                     e.Cell.Row.Cells.Item("WebMarkupPercent").Value = ProductPrice.MarkonPercentage(lProductPrice.SitePrice, lProductPrice.WebPrice)
 
                                     UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.WebMarkupPercent)
@@ -783,11 +783,11 @@ Partial Public Class frmINVPriceListEdit
                                         ' recalculate it. Under any other method, the new
                                         ' percentage is only stored.
                                         Case PriceList.MarkupMethodEnum.SitePriceMarkedUpToResWebVendPrice, PriceList.MarkupMethodEnum.SitePriceToResWebVendAutoCalculatedPrice
-                                            If (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.pSitePriceCalculateOnResidentPrice) Then
+                                            If (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.Markup) Then
                                                 e.Cell.Row.Cells.Item("WebPrice").Value = ProductPrice.MarkupPrice(lProductPrice.SitePrice, lProductPrice.WebMarkupPercent, lProductPrice.ExemptAmount) / 100
 
                                                 UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.WebPrice)
-                                            ElseIf (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.pSitePriceCalculateOnWebPrice) Then
+                                            ElseIf (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.Markon) Then
                                                 e.Cell.Row.Cells.Item("WebPrice").Value = ProductPrice.MarkonPrice(lProductPrice.SitePrice, lProductPrice.WebMarkupPercent, lProductPrice.ExemptAmount) / 100
 
                                                 UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.WebPrice)
@@ -813,11 +813,11 @@ Partial Public Class frmINVPriceListEdit
                             If _AutoMarkInProgress = False Then
                                 _AutoMarkInProgress = True
 
-                                If (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.pSitePriceCalculateOnResidentPrice) Then
+                                If (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.Markup) Then
                                     e.Cell.Row.Cells.Item("VendMarkupPercent").Value = ProductPrice.MarkupPercentage(lProductPrice.SitePrice, lProductPrice.VendPrice)
 
                                     UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.VendMarkupPercent)
-                                ElseIf (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.pSitePriceCalculateOnWebPrice) Then
+                                ElseIf (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.Markon) Then
                                     e.Cell.Row.Cells.Item("VendMarkupPercent").Value = ProductPrice.MarkonPercentage(lProductPrice.SitePrice, lProductPrice.VendPrice)
 
                                     UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.VendMarkupPercent)
@@ -843,11 +843,11 @@ Partial Public Class frmINVPriceListEdit
                                         ' Only methods that derive a vend price from the site
                                         ' price recalculate it here.
                                         Case PriceList.MarkupMethodEnum.SitePriceToResidentWebAndVendAutoCalculatedPrice, PriceList.MarkupMethodEnum.SitePriceToResWebVendAutoCalculatedPrice
-                                            If (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.pSitePriceCalculateOnResidentPrice) Then
+                                            If (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.Markup) Then
                                                 e.Cell.Row.Cells.Item("VendPrice").Value = ProductPrice.MarkupPrice(lProductPrice.SitePrice, lProductPrice.VendMarkupPercent, lProductPrice.ExemptAmount) / 100
 
                                                 UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.VendPrice)
-                                            ElseIf (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.pSitePriceCalculateOnWebPrice) Then
+                                            ElseIf (Globals.GlobalSettings.UserOptions.AllowSitePriceOnWebVendPricelists = True) And (Globals.GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.Markon) Then
                                                 e.Cell.Row.Cells.Item("VendPrice").Value = ProductPrice.MarkonPrice(lProductPrice.SitePrice, lProductPrice.VendMarkupPercent, lProductPrice.ExemptAmount) / 100
 
                                                 UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.VendPrice)

@@ -179,7 +179,7 @@ Partial Public Class frmINVPriceListEdit
     End Sub
 
     Private Function DerivedPrice(ByVal SitePrice As Integer, ByVal Percent As Double, ByVal ExemptAmount As Integer) As Integer
-        If GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.pSitePriceCalculateOnWebPrice Then
+        If GlobalSettings.UserOptions.WebVendPricelistAutoCalculationMethod = ProductPrice.CalculateMethod.Markon Then
             Return ProductPrice.MarkonPrice(SitePrice, Percent, ExemptAmount)
         End If
         Return ProductPrice.MarkupPrice(SitePrice, Percent, ExemptAmount)

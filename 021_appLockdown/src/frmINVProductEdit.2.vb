@@ -56,7 +56,7 @@ Partial Public Class frmINVProductEdit
             End If
 
             If _Product.IsKit = False And _Product.ProductID > 0 Then
-                _ParentKits.DBFind(KitProductsList.DBFindEnum.KitProductID, _Product.ProductID)
+                _ParentKits.DBFind(KitProductsList.DBFindEnum.ByPartProductID, _Product.ProductID)
                 If _KitProducts.Count > 0 Then
 
                 End If
@@ -65,7 +65,7 @@ Partial Public Class frmINVProductEdit
             ' Component items are loaded only for saved kits; for anything else the list is
             ' emptied so a previous product's components don't linger.
             If _Product.ProductID > 0 And _Product.IsKit Then
-                _KitProducts.DBFind(KitProductsList.DBFindEnum.ParentProductID, _Product.ProductID)
+                _KitProducts.DBFind(KitProductsList.DBFindEnum.ByKitID, _Product.ProductID)
             Else
                 _KitProducts.Clear()
             End If
@@ -91,7 +91,7 @@ Partial Public Class frmINVProductEdit
         If _Product.IsNew = True Then
             _InvProduct = _InvProducts.NewInventoryProduct
         Else
-            _InvProducts.DBFind(True, InventoryProductList.MultiParameterDBFindEnum.EntityIDProductID, _Inventory.EntityID, _Product.ProductID)
+            _InvProducts.DBFind(True, InventoryProductList.MultiParameterDBFindEnum.ByInventoryAndProductIDs, _Inventory.EntityID, _Product.ProductID)
             If _InvProducts.Count = 0 Then
 
                 Throw (New Exception("Could not find inventory product record."))
@@ -115,7 +115,7 @@ Partial Public Class frmINVProductEdit
     Private Sub SecurityDisplay()
 
         Dim bSecAllowed As Boolean = GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ProductEditing)
-        Dim bProdPriceEdit = GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ProductPriceEdit)
+        Dim bProdPriceEdit = GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CustomerPrices)
 
         txtShortDescription.Enabled = bSecAllowed Or bProdPriceEdit
         txtShortDescSpanish.Enabled = bSecAllowed Or bProdPriceEdit
@@ -375,7 +375,7 @@ Partial Public Class frmINVProductEdit
         cmbVendor5.Items.Add(Nothing, "")
         Dim Increm As Long
         Increm += 1
-        _Vendors.DBFind(True, FinancialEntityList.DBFindEnum.VendorListAll, FinancialEntity.EntityGroupEnum.Vendor)
+        _Vendors.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Vendor)
         ' Only active vendors are listed, sorted by name.
         _Vendors.ActivateFilter("IsActive=1", "Name ASC", DataViewRowState.CurrentRows)
         For Each theEnt In _Vendors
@@ -424,7 +424,7 @@ Partial Public Class frmINVProductEdit
         Dim indexcounter As Long
         cmbGroup.Items.Clear()
 
-        _ProductGroups.DBFind(ProductGroupList.DBFindEnum.AllActiveGroups, 0)
+        _ProductGroups.DBFind(ProductGroupList.DBFindEnum.All, 0)
         _ProductGroups.ActivateFilter("", "Name ASC", DataViewRowState.CurrentRows)
         For Each theGroup In _ProductGroups
             theItem = New ValueListItem
@@ -450,7 +450,7 @@ Partial Public Class frmINVProductEdit
         cmbCommissaryFundOverride.Items.Clear()
         ' "Default" (value 0) is selected first. A product with no override, or whose fund isn't
         ' among the onsite-enabled funds, stays on Default.
-        _OnsiteFunds.DBFind(True, FinancialEntityList.DBFindEnum.OnsiteEnabledOperationFunds, Nothing)
+        _OnsiteFunds.DBFind(True, FinancialEntityList.DBFindEnum.ActiveOnsiteFunds, Nothing)
 
         theItem = New ValueListItem
         theItem.DisplayText = "Default"

@@ -93,7 +93,7 @@ Public Class frmINVProductUPC
                 Dim lookup As New ProductUPCList
                 ' The database check catches codes stored on other products; the local check above
                 ' only covers this item.
-                lookup.DBFind(ProductUPCList.DBFindEnum.Find_PrimaryKey, addITUPC.UPC)
+                lookup.DBFind(ProductUPCList.DBFindEnum.ByUPC, addITUPC.UPC)
 
                 If lookup.Count > 0 Then
                     Dim iprod As New ProductList

@@ -205,7 +205,7 @@ Public Class frmINVVendorProductEdit
                 oVendorProduct.PurchaseUnit = CInt(cmbPurchaseUnit.SelectedItem.DataValue)
             Else
                 ' With no unit selected, the record is saved as Unknown.
-                oVendorProduct.PurchaseUnit = libLockdown.ProductUnits.ProductUnitTypes.Unknown
+                oVendorProduct.PurchaseUnit = libLockdown.ProductUnits.ProductUnitTypes.Unit_Each
             End If
 
             If cmbProduct.SelectedIndex >= 0 Then
@@ -279,7 +279,7 @@ Public Class frmINVVendorProductEdit
 
     Private Sub frmINVVendorProductEdit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Hiding the box does not stop its value from being saved.
-        If GlobalSettings.UserOptions.VendorProductImportControl = False Then
+        If GlobalSettings.UserOptions.VendorProductImport = False Then
             chkOverrideImportQty.Visible = False
         End If
 

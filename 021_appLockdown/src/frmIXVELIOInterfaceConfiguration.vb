@@ -94,9 +94,9 @@ Public Class frmIXVELIOInterfaceConfiguration
         ' Reasons flagged by the deduct-invoice code are tried first. The product-selected search
         ' runs only when that returns nothing, so the list comes from one search or the other,
         ' never both.
-        cl.DBFind(True, CreditReasonList.DBFindEnum.sDeductInvoiceCode, 1)
+        cl.DBFind(True, CreditReasonList.DBFindEnum.LocalActiveIXVELIOCreditReasons, 1)
         If cl.Count = 0 Then
-            cl.DBFind(True, CreditReasonList.DBFindEnum.sProductSelected, 1)
+            cl.DBFind(True, CreditReasonList.DBFindEnum.ImportedActiveIXVELIOCreditReasons, 1)
         End If
         ' This sorts by CodeDescription ascending. The combo order, and so the indexes counted
         ' below, follow this sort.

@@ -88,7 +88,7 @@ Partial Class frmInmateBill
         FinancialEntity1.DOCNumber = ""
         FinancialEntity1.DriversLicense = ""
         FinancialEntity1.EMType = ""
-        FinancialEntity1.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Visitor
+        FinancialEntity1.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Unspecified
         FinancialEntity1.EthnicCode = libLockdown.FinancialEntity.EthnicGroupEnum.Unspecified
         FinancialEntity1.EthnicCodeInt = 0
         FinancialEntity1.FederalID = ""
@@ -128,7 +128,7 @@ Partial Class frmInmateBill
         FinancialEntity1.Race = ""
         FinancialEntity1.ReleaseDisposition = ""
         FinancialEntity1.ResidentIDString = "0"
-        FinancialEntity1.ResidentSubGroup = libLockdown.FinancialEntity.ResidentSubGroups.Standard
+        FinancialEntity1.ResidentSubGroup = libLockdown.FinancialEntity.ResidentSubGroups.None
         FinancialEntity1.SalesTaxInPrice = False
         FinancialEntity1.SalesTaxPercent = 0.0R
         FinancialEntity1.SalesTaxRate = 0
@@ -176,7 +176,7 @@ Partial Class frmInmateBill
         FinancialEntity2.DOCNumber = ""
         FinancialEntity2.DriversLicense = ""
         FinancialEntity2.EMType = ""
-        FinancialEntity2.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Visitor
+        FinancialEntity2.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Unspecified
         FinancialEntity2.EthnicCode = libLockdown.FinancialEntity.EthnicGroupEnum.Unspecified
         FinancialEntity2.EthnicCodeInt = 0
         FinancialEntity2.FederalID = ""
@@ -216,7 +216,7 @@ Partial Class frmInmateBill
         FinancialEntity2.Race = ""
         FinancialEntity2.ReleaseDisposition = ""
         FinancialEntity2.ResidentIDString = "0"
-        FinancialEntity2.ResidentSubGroup = libLockdown.FinancialEntity.ResidentSubGroups.Standard
+        FinancialEntity2.ResidentSubGroup = libLockdown.FinancialEntity.ResidentSubGroups.None
         FinancialEntity2.SalesTaxInPrice = False
         FinancialEntity2.SalesTaxPercent = 0.0R
         FinancialEntity2.SalesTaxRate = 0

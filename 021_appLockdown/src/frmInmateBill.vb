@@ -45,7 +45,7 @@ Public Class frmInmateBill
                 If Me.PrimaryEntity.EntityID > 0 Then
                     Dim recent As New TransactionList
                     ' The range runs from seven days before now up to now.
-                    recent.DBFind(TransactionList.DBFindEnum.EntityID, Me.PrimaryEntity.EntityID, 0, Date.Now.AddDays(-7), Now)
+                    recent.DBFind(TransactionList.DBFindEnum.ByEntityID_ALL, Me.PrimaryEntity.EntityID, 0, Date.Now.AddDays(-7), Now)
                     Me.UcInmateStatus1.DisplayTransaction = recent
                 End If
             End If
@@ -88,7 +88,7 @@ Public Class frmInmateBill
             End If
 
             If Not Done Then
-                If Me.PrimaryEntity.EntityGroup = FinancialEntity.EntityGroupEnum.Deposits Then
+                If Me.PrimaryEntity.EntityGroup = FinancialEntity.EntityGroupEnum.SiteFund Then
                     If Me._BankAccount Is Nothing Then
                         MessageBox.Show("You must select a bank account.", "Lockdown", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         Done = True
@@ -201,14 +201,14 @@ Public Class frmInmateBill
                     ' The bill type follows the source account: gift card entity, resident worker
                     ' fund, resident to resident, and otherwise NotSet.
                     If Me.PrimaryEntity.EntityID = GlobalSettings.UserOptions.GiftCardEntityID Then
-                        BillTypeID = Transaction.BillTypeEnum.GiftCardPurchase
+                        BillTypeID = Transaction.BillTypeEnum.GiftCardDeposit
                     ElseIf Me.PrimaryEntity.EntityID = GlobalSettings.UserOptions.ResidentWorkerFundID Then
                         'Billed directly from Resident Worker Fund
                         BillTypeID = Transaction.BillTypeEnum.ResidentWorkerBill
                     ElseIf Me.PrimaryEntity.EntityGroup = FinancialEntity.EntityGroupEnum.Resident And Me.UcBill1.PayEntity.EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then
                         BillTypeID = Transaction.BillTypeEnum.InmateOrRestrictionFundToInmateOrRestrictionFund
                     Else
-                        BillTypeID = Transaction.BillTypeEnum.NotSet
+                        BillTypeID = Transaction.BillTypeEnum.SalesFees
                     End If
 
                     Dim Fund As Long = 0
@@ -352,7 +352,7 @@ Public Class frmInmateBill
         If Me.UcInmateFindDropdown1.Enabled Then
             ' Site funds are offered in the account finder only to users allowed to bill court or
             ' organisation funds.
-            If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.BillCourtOrgFunds) Then
+            If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.FundBilling) Then
                 Me.UcInmateFindDropdown1.ShowSiteFunds = True
             Else
                 Me.UcInmateFindDropdown1.ShowSiteFunds = False
@@ -366,7 +366,7 @@ Public Class frmInmateBill
             If Not PrimaryEntity Is Nothing And Not Entity Is Nothing Then
                 ' This warns when a Deposits account bills to a resident, other than the gift card
                 ' or resident worker fund. That moves money into the resident's account.
-                If PrimaryEntity.EntityGroup = FinancialEntity.EntityGroupEnum.Deposits And Entity.EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then
+                If PrimaryEntity.EntityGroup = FinancialEntity.EntityGroupEnum.SiteFund And Entity.EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then
                     If PrimaryEntity.EntityID <> GlobalSettings.UserOptions.GiftCardEntityID AndAlso PrimaryEntity.EntityID <> GlobalSettings.UserOptions.ResidentWorkerFundID Then
                         'Billing TO a resident from bank account
                         If Not GlobalSettings.DisableMoneyTransferWarning Then

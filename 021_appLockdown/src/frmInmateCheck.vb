@@ -58,7 +58,7 @@ Partial Public Class frmInmateCheck
                     Dim q As New TransactionList
                     ' Shows the resident's unlocked transactions from the last 7 days, e.g. a save
                     ' on the 10th shows those from the 3rd onward.
-                    q.DBFind(TransactionList.DBFindEnum.dbAllUnLockedTransactionsByEntityIDAndDate, PrimaryEntity.EntityID, 0, Date.Now.AddDays(-7), Now())
+                    q.DBFind(TransactionList.DBFindEnum.ByEntityID_ALL, PrimaryEntity.EntityID, 0, Date.Now.AddDays(-7), Now())
                     UcInmateStatus1.DisplayTransaction = q
                 End If
             End If
@@ -151,12 +151,12 @@ Partial Public Class frmInmateCheck
 
                 Dim cdl As New libLockdown.CashDrawerList
                 ' Used only after the save, to decide whether the ATM disbursement report prints.
-                cdl.DBFind(libLockdown.CashDrawerList.DBFindEnum.dbAllCashDrawersByBankID, 0)
+                cdl.DBFind(libLockdown.CashDrawerList.DBFindEnum.All, 0)
 
                 Dim SavingsTransferCancel As Boolean = False
                 ' Money moves from savings only for a member whose check draws on the savings
                 ' drawer's bank account while another drawer is in use.
-                If PrimaryEntity.EntityGroup = FinancialEntity.EntityGroupEnum.enitiyGroupMember AndAlso GlobalSettings.CashDrawer.CashDrawerID <> GlobalSettings.SavingsCashDrawer.CashDrawerID AndAlso _BankAccount.BankAccountID = GlobalSettings.SavingsCashDrawer.BankAccountID Then
+                If PrimaryEntity.EntityGroup = FinancialEntity.EntityGroupEnum.Resident AndAlso GlobalSettings.CashDrawer.CashDrawerID <> GlobalSettings.SavingsCashDrawer.CashDrawerID AndAlso _BankAccount.BankAccountID = GlobalSettings.SavingsCashDrawer.BankAccountID Then
                     Dim q As New frmSavingsCheckTransfer()
                     q.Resident = PrimaryEntity
                     q.BankAccount = _BankAccount
@@ -181,8 +181,8 @@ Partial Public Class frmInmateCheck
                             Dim dtNow As Date = Date.Now
                             ' A zero amount skips its transfer and leaves its slot at 0, which the
                             ' linking loop skips.
-                            If MandatoryAmount > 0 Then decTransID(0) = PrimaryEntity.TransferFromSavings(GlobalSettings.Database, Nothing, MandatoryAmount, "Savings Transfer for check " & UcCheck1.CheckNumber, dtNow, dtNow, "", 0, 0, _BankAccount.BankAccountID, ResidentBalanceType.ResidentBalanceTypeEnum.rbtSavingsMandatoryBalance)
-                            If VoluntaryAmount > 0 Then decTransID(1) = PrimaryEntity.TransferFromSavings(GlobalSettings.Database, Nothing, VoluntaryAmount, "Savings Transfer for check " & UcCheck1.CheckNumber, dtNow, dtNow, "", 0, 0, _BankAccount.BankAccountID, ResidentBalanceType.ResidentBalanceTypeEnum.rbtSavingsBalance)
+                            If MandatoryAmount > 0 Then decTransID(0) = PrimaryEntity.TransferFromSavings(GlobalSettings.Database, Nothing, MandatoryAmount, "Savings Transfer for check " & UcCheck1.CheckNumber, dtNow, dtNow, "", 0, 0, _BankAccount.BankAccountID, ResidentBalanceType.ResidentBalanceTypeEnum.Savings)
+                            If VoluntaryAmount > 0 Then decTransID(1) = PrimaryEntity.TransferFromSavings(GlobalSettings.Database, Nothing, VoluntaryAmount, "Savings Transfer for check " & UcCheck1.CheckNumber, dtNow, dtNow, "", 0, 0, _BankAccount.BankAccountID, ResidentBalanceType.ResidentBalanceTypeEnum.SavingsSecondary)
 
                             ' Debt is also ignored when the ignore-debt checkbox is hidden; the
                             ' non-savings path below passes IgnoreDebt alone.
@@ -302,7 +302,7 @@ Partial Public Class frmInmateCheck
         If UcInmateFindDropdown1.Enabled Then
             ' Site funds are offered only to users allowed free-form data; bond site funds also
             ' need the self-bond option.
-            If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ActivateFreeFormData) Then
+            If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.FundChecks) Then
                 UcInmateFindDropdown1.ShowSiteFunds = True
                 If GlobalSettings.UserOptions.EnableSelfBondAgencyOptions Then
                     UcInmateFindDropdown1.ShowBondSiteFunds = True

@@ -15,7 +15,7 @@ Public Class frmInvoiceRange
         Dim invoices As New InvoiceList
 
         Try
-            invoices.DBFind(InvoiceList.DBFindEnum.DBF_InvoiceNumberRange, nmStart.Value, nmEnd.Value)
+            invoices.DBFind(InvoiceList.DBFindEnum.AllReferenceRange, nmStart.Value, nmEnd.Value)
             ' The dialog stays open here so staff can change the range and try again.
             If invoices.Count = 0 Then
                 MessageBox.Show("No invoices found in the specified range", "Lockdown")

@@ -131,7 +131,7 @@ Public Class frmJobAssignmentEdit
 
             ' Assignments from another facility, or users without AccessClientAccounts, get a
             ' read-only view.
-            If _Assignment.FacilityID <> Globals.GlobalSettings.CurrentFacility.FacilityID Or Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.AccessClientAccounts) Then
+            If _Assignment.FacilityID <> Globals.GlobalSettings.CurrentFacility.FacilityID Or Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.PayrollJobEdit) Then
                 Me.cmdSave.Visible = False
                 Me.cmdTerminate.Visible = False
                 Me.lblDelete.Visible = False

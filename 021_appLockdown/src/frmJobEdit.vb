@@ -34,7 +34,7 @@ Public Class frmJobEdit
             nmDefaultDays.Value = _CurrentJob.DefaultDays
 
             'Paygrades
-            _PayGrades.DBFind(True, JobPayGradesList.DBFindEnum.JobIDOnly, JobID)
+            _PayGrades.DBFind(True, JobPayGradesList.DBFindEnum.JobIDActive, JobID)
 
             DisplayPaygrades()
 
@@ -49,7 +49,7 @@ Public Class frmJobEdit
 
         ' Without ManageJobs, the user cannot edit or delete grades or save. The active and
         ' inactive labels are disabled.
-        If Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ManageJobs) Then
+        If Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.PayrollJobEdit) Then
             lblActive.Enabled = False
             lblInactive.Enabled = False
 
@@ -92,9 +92,9 @@ Public Class frmJobEdit
         ' AfterDays use the daily rate, Monthly and PromoteToCOBA use the monthly rate, and Hourly
         ' uses the hourly rate. Any other type leaves Pay blank.
         For Each row In gridPayGrades.Rows
-            If row.Cells("PayType").Value = JobPayGrade.PayTypes.Daily Or row.Cells("PayType").Value = JobPayGrade.PayTypes.AfterDays Then
+            If row.Cells("PayType").Value = JobPayGrade.PayTypes.DaysAssigned Or row.Cells("PayType").Value = JobPayGrade.PayTypes.DaysWorked Then
                 row.Cells("Pay").Value = MoneyFormat(CLng(row.Cells("PayRateDaily").Value)) + " / d"
-            ElseIf row.Cells("PayType").Value = JobPayGrade.PayTypes.Monthly Or row.Cells("PayType").Value = JobPayGrade.PayTypes.PromoteToCOBA Then
+            ElseIf row.Cells("PayType").Value = JobPayGrade.PayTypes.MonthsAssigned Or row.Cells("PayType").Value = JobPayGrade.PayTypes.MonthsOverrideable Then
                 row.Cells("Pay").Value = MoneyFormat(CLng((row.Cells("PayRateMonthly").Value))) + " / m"
             ElseIf row.Cells("PayType").Value = JobPayGrade.PayTypes.HoursWorked Then
                 row.Cells("Pay").Value = MoneyFormat(CLng(row.Cells("PayRateHourly").Value)) + " / h"
@@ -298,7 +298,7 @@ Public Class frmJobEdit
         ' The active state toggles only for saved jobs. It is blocked in both directions while
         ' active assignments exist at the current facility.
         If JobID > 0 Then
-            assignments.DBFind(True, JobAssignmentsList.DBFindEnum.JobIDActive, JobID, GlobalSettings.CurrentFacility.FacilityID)
+            assignments.DBFind(True, JobAssignmentsList.DBFindEnum.ActiveByJobID, JobID, GlobalSettings.CurrentFacility.FacilityID)
             If assignments.Count > 0 Then
                 MsgBox("This job cannot be deactivated because it is currently assigned to a resident.")
             Else

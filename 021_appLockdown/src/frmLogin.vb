@@ -88,7 +88,7 @@ Partial Public Class frmLogin
         ' database.
         If lblUsername.Text <> "Web Username" Then
             Try
-                Call DatabaseInit.InitializeSite(TargetSite, libLockdown.Update.ProcessTypes.Setup, txtUsername.Text)
+                Call DatabaseInit.InitializeSite(TargetSite, libLockdown.Update.ProcessTypes.Lockdown, txtUsername.Text)
             Catch ex As DatabaseConnectionException
                 'Want this to fail to bubble up -- this will be caught in modStartup
                 If _KioskMode Then
@@ -157,7 +157,7 @@ Partial Public Class frmLogin
 
         Dim TargetSite As Site = CType(Me.cmbSites.SelectedItem.DataValue, Site)
         Try
-            Call DatabaseInit.InitializeSite(TargetSite, libLockdown.Update.ProcessTypes.Setup, txtUsername.Text)
+            Call DatabaseInit.InitializeSite(TargetSite, libLockdown.Update.ProcessTypes.Lockdown, txtUsername.Text)
         Catch ex As DatabaseConnectionException
             'Want this to fail to bubble up -- this will be caught in modStartup
             If _KioskMode Then
@@ -201,7 +201,7 @@ Partial Public Class frmLogin
 
             Dim TargetSite As Site = CType(Me.cmbSites.SelectedItem.DataValue, Site)
             Try
-                Call DatabaseInit.InitializeSite(TargetSite, libLockdown.Update.ProcessTypes.Setup, txtUsername.Text)
+                Call DatabaseInit.InitializeSite(TargetSite, libLockdown.Update.ProcessTypes.Lockdown, txtUsername.Text)
             Catch ex As DatabaseConnectionException
                 'Want this to fail to bubble up -- this will be caught in modStartup
                 If _KioskMode Then
@@ -260,7 +260,7 @@ Partial Public Class frmLogin
         Next
         'Initialize Selected Site only...
         Try
-            Call DatabaseInit.InitializeSite(TargetSite, libLockdown.Update.ProcessTypes.Setup, txtUsername.Text)
+            Call DatabaseInit.InitializeSite(TargetSite, libLockdown.Update.ProcessTypes.Lockdown, txtUsername.Text)
         Catch ex As DatabaseConnectionException
             'Want this to fail to bubble up -- this will be caught in modStartup
             If _KioskMode Then
@@ -390,7 +390,7 @@ Partial Public Class frmLogin
             MsgBoxLog("Lockdown Access Credentials Error", ErrorMsgType.ErrorMsg, "Could not authenticate your Lockdown Access Credentials.", "", ex)
             ' The state is reset to None only if it is still Waiting. A Fail recorded by the
             ' rejection branch above is left as it is.
-            If GlobalSettings.CurrentUserAuth.AuthResponseWeb = libLockdown.UserAuth.WebAuthResponseEnum.Waiting Then
+            If GlobalSettings.CurrentUserAuth.AuthResponseWeb = libLockdown.UserAuth.WebAuthResponseEnum.NotAttempted Then
                 Dim auth As libLockdown.UserAuth = GlobalSettings.GetCurrentUserAuthDBSafe
                 auth.AuthResponseWeb = UserAuth.WebAuthResponseEnum.NotAttempted
                 auth.DBUpdate()
@@ -499,7 +499,7 @@ Partial Public Class frmLogin
 
         cmbSites.Clear()
         ' The list is sorted by name, which is the order of the combo items.
-        SiteList_.DBFind(SiteList.DBFindEnum.SortName, 0)
+        SiteList_.DBFind(SiteList.DBFindEnum.All, 0)
         For Each TargetSite In SiteList_
             ComboItem = New Infragistics.Win.ValueListItem
             ComboItem.DisplayText = TargetSite.Name

@@ -53,7 +53,7 @@ Public Class frmMassCredit
         Next
 
         ' Preload the invoice numbers
-        _Invoices.DBFind(InvoiceList.DBFindEnum.FindAdjustmentInvoices, 0, True)
+        _Invoices.DBFind(InvoiceList.DBFindEnum.OrdersFinalized, 0, True)
         ' Sorted by descending InvoiceID, so index 0 below is the highest ID.
         _Invoices.ActivateFilter("", "InvoiceID DESC", DataViewRowState.CurrentRows)
         Dim objInvoice As Invoice
@@ -282,7 +282,7 @@ Public Class frmMassCredit
                         ' falls back to Guid.Empty.
                         If objInvoice.IsOnsite Then
                             Dim dl As CustomerDetailList = New CustomerDetailList()
-                            dl.DBFind(CustomerDetailList.DBFindEnum.FindCustomersByCustomerID, Globals.GlobalSettings.UserOptions.OnsiteCustomerID)
+                            dl.DBFind(CustomerDetailList.DBFindEnum.ByEntityID, Globals.GlobalSettings.UserOptions.OnsiteCustomerID)
                             If dl.Count > 0 Then
                                 uid = dl.Item(0).DefaultMassCreditReason
                             Else
@@ -302,7 +302,7 @@ Public Class frmMassCredit
                         ' The default is looked up by its Guid and turned into the integer
                         ' CreditReasonID that the combo items carry. No match gives 0, the blank
                         ' item.
-                        lstReasons.DBFind(True, CreditReasonList.DBFindEnum.FindByPK, uid)
+                        lstReasons.DBFind(True, CreditReasonList.DBFindEnum.AllCurrentByCeditReasonID, uid)
                         If lstReasons.Count > 0 Then
                             iCreditReasonID = lstReasons(0).CreditReasonID
                         Else
@@ -314,7 +314,7 @@ Public Class frmMassCredit
                         If objInvoice.IsOnsite Then
                             ' Onsite invoices offer resident-credit reasons; others offer
                             ' mass-credit reasons.
-                            lstReasons.DBFind(True, CreditReasonList.DBFindEnum.FindByCreditReasonsTypeID, CreditReason.CreditReasonTypeEnum.CreditReasonResidentCredit)
+                            lstReasons.DBFind(True, CreditReasonList.DBFindEnum.FindByCreditReasonsTypeID, CreditReason.CreditTypes.NormalCredit)
                         Else
                             lstReasons.DBFind(True, CreditReasonList.DBFindEnum.FindMassCreditReasonsByAvailabilityID)
                         End If

@@ -83,7 +83,7 @@ Public Class frmMassStock
                 Next
 
                 'Export VendorProducts common products to all customers on this pricelist
-                CustList.DBFind(CustomerDetailList.DBFindEnum.VendorPriceList, PriceList.PriceListID)
+                CustList.DBFind(CustomerDetailList.DBFindEnum.ByPriceListID, PriceList.PriceListID)
                 For Each Cust In CustList
                     EntityList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Cust.EntityID)
                     If EntityList.Count > 0 Then
@@ -94,7 +94,7 @@ Public Class frmMassStock
 
                 'Export VendingMachines to all customers on this pricelist
                 Dim VendMachineList As New VendingMachineList
-                VendMachineList.DBFind(True, VendingMachineList.DBFindEnum.PriceListID, PriceList.PriceListID)
+                VendMachineList.DBFind(True, VendingMachineList.DBFindEnum.ActiveByPricelistID, PriceList.PriceListID)
 
                 For Each Machine In VendMachineList
                     ' Skips customers already in ExportedList, including those added while an
@@ -153,7 +153,7 @@ Public Class frmMassStock
                 Next
 
                 'Export VendorProducts common products to all customers on this pricelist
-                CustList.DBFind(CustomerDetailList.DBFindEnum.VendorPriceList, PriceList.PriceListID)
+                CustList.DBFind(CustomerDetailList.DBFindEnum.ByPriceListID, PriceList.PriceListID)
                 For Each Cust In CustList
                     EntityList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Cust.EntityID)
                     If EntityList.Count > 0 Then
@@ -164,7 +164,7 @@ Public Class frmMassStock
 
                 'Export VendingMachines to all customers on this pricelist
                 Dim VendMachineList As New VendingMachineList
-                VendMachineList.DBFind(True, VendingMachineList.DBFindEnum.PriceListID, PriceList.PriceListID)
+                VendMachineList.DBFind(True, VendingMachineList.DBFindEnum.ActiveByPricelistID, PriceList.PriceListID)
 
                 For Each Machine In VendMachineList
                     If (From id As Integer In ExportedList

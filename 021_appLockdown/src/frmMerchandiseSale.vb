@@ -59,7 +59,7 @@ Public Class frmMerchandiseSale
     Protected Overrides Function ShowFix() As Boolean
         Dim TF As New TFGlobals
         ' The correction screen covers both sales and merchandise returns.
-        TF.MainForm.ShowFixScreen(Transaction.TransactionType.MerchandiseSale, Transaction.TransactionType.MerchandiseReturn)
+        TF.MainForm.ShowFixScreen(Transaction.TransactionType.Add, Transaction.TransactionType.Bill)
     End Function
 
     Protected Overrides Function SaveForm() As Boolean

@@ -15,7 +15,7 @@ Public Class frmNonResidentBondPayment
         afCounty.ShowResidents = False
         afCounty.ShowSiteFunds = False
 
-        If Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.Bonds_Modify) Then
+        If Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.BondPayments) Then
             cmdSave.Enabled = False
         End If
 

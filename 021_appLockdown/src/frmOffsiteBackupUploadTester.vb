@@ -104,7 +104,7 @@ Public Class frmOffsiteBackupUploadTester
                 oAutoBackup.CompressToZip()
             Next
 
-            oAutoBackupList.DBFind(True, AutoOffsiteBackupList.DBFindEnum.ByBackupStatus, AutoOffsiteBackup.BackupStatuses.ReadyForBackup)
+            oAutoBackupList.DBFind(True, AutoOffsiteBackupList.DBFindEnum.ByBackupStatus, AutoOffsiteBackup.BackupStatuses.ReadyToCompress)
             For Each oAutoBackup In oAutoBackupList
                 nBackupID = oAutoBackup.AutoOffsiteBackupID
                 oAutoBackup.CompressToZip()
@@ -145,7 +145,7 @@ Public Class frmOffsiteBackupUploadTester
                 oAutoBackup.UploadBackupFile()
             Next
 
-            oAutoBackupList.DBFind(True, AutoOffsiteBackupList.DBFindEnum.ByBackupStatus, AutoOffsiteBackup.BackupStatuses.Compressed)
+            oAutoBackupList.DBFind(True, AutoOffsiteBackupList.DBFindEnum.ByBackupStatus, AutoOffsiteBackup.BackupStatuses.ReadyToUpload)
             For Each oAutoBackup In oAutoBackupList
                 nBackupID = oAutoBackup.AutoOffsiteBackupID
                 'send backup over WAN

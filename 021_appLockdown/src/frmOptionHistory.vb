@@ -27,7 +27,7 @@ Public Class frmOptionHistory
         ' grid. Field names must match the designer's grid column keys.
         Dim Lists = (From H As RegistryHistory In S.GetHistoryForKey(_OptionName)
                      Order By H.DateChanged Descending
-                     Select H.DateChanged, H.OldValue, H.NewValue, H.ID, H.Priority, H.UserName, H.StationID, StationName = String.Empty, PrioritySpecific = String.Empty).ToList
+                     Select New With {H.DateChanged, H.OldValue, H.NewValue, H.ID, H.Priority, H.UserName, H.StationID, .StationName = String.Empty, .PrioritySpecific = String.Empty}).ToList
         ' Each lookup has its own Try, so a missing station or scope shows "Error" in that row
         ' only and the rest of the history still loads.
         For Each L In Lists

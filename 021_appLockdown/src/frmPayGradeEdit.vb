@@ -309,7 +309,7 @@ Public Class frmPayGradeEdit
             ' This checks only existing grades. It counts current assignments to this grade at the
             ' current facility.
             Dim InmateAssignments As New JobAssignmentsList
-            InmateAssignments.DBFind(True, JobAssignmentsList.DBFindEnum.Groups_PayGrade, _JobPayGrade.PayGradeID, Globals.GlobalSettings.CurrentFacility.FacilityID)
+            InmateAssignments.DBFind(True, JobAssignmentsList.DBFindEnum.ByJobPaygradeID, _JobPayGrade.PayGradeID, Globals.GlobalSettings.CurrentFacility.FacilityID)
 
             ' For example, with 5 assigned, entering 3 restores the saved maximum.
             If InmateAssignments.Count > nmMaxAssignments.Value Then

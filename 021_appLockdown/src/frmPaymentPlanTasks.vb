@@ -94,7 +94,7 @@ Public Class frmPaymentPlanTasks
 
     Private Sub LoadPaymentPlanCombo()
         If _FilterMode = PlanFilter.Current Then
-            _PaymentPlans.DBFind(True, libLockdown.PaymentPlanList.DBFindEnum.EntityIDOrderByIDDESC, _Resident.EntityID)
+            _PaymentPlans.DBFind(True, libLockdown.PaymentPlanList.DBFindEnum.ByEntityID, _Resident.EntityID)
         ElseIf _FilterMode = PlanFilter.All Then
             _PaymentPlans.DBFind(True, libLockdown.PaymentPlanList.DBFindEnum.ByEntityID, _Resident.EntityID)
         End If
@@ -225,7 +225,7 @@ Public Class frmPaymentPlanTasks
                 Dim d1 As MsgBoxResult = MsgBox("There is currently an active payment plan on this inmate's account.  If you continue, we will deactivate that plan and reactivate this one for you. The resident will have to re-sign the agreement form. Would you like to continue?", MsgBoxStyle.YesNo)
                 If d1 = MsgBoxResult.Yes Then
                     Dim p As New libLockdown.PaymentPlanList
-                    p.DBFind(True, libLockdown.PaymentPlanList.DBFindEnum.EntityIDOrderByIDDESC, _Resident.EntityID)
+                    p.DBFind(True, libLockdown.PaymentPlanList.DBFindEnum.ByEntityID, _Resident.EntityID)
                     For Each d2 As libLockdown.PaymentPlan In p
                         d2.DeactivatePlan(t)
                     Next
@@ -278,7 +278,7 @@ Public Class frmPaymentPlanTasks
             ' The agreement contact is looked up only when the RTF agreement option is on.
             ' Otherwise the report gets Nothing and the trailing True.
             If libLockdown.Globals.GlobalSettings.UserOptions.PaymentPlanRTFAgreementForm("") Then
-                rR.DBFind(libLockdown.ContactList.DBFindEnum.ByEntityIDAndType, _Resident.EntityID, libLockdown.Contact.ContactType.PaymentPlanAgreement)
+                rR.DBFind(libLockdown.ContactList.DBFindEnum.ByEntityIDAndType, _Resident.EntityID, libLockdown.Contact.ContactType.AuthorizedContact)
                 If rR.Count > 0 Then agreemntConnct = rR.Item(0)
             End If
 
@@ -570,7 +570,7 @@ Public Class frmPaymentPlanTasks
 
             ' Runs after the Select so the permission check overrides whatever the mode made
             ' visible.
-            If Not libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.ReactivatePaymentPlan) Then
+            If Not libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.ScheduledPayments) Then
                 cmdReactivatePlan.Visible = False
             End If
 

@@ -42,12 +42,12 @@ Public Class frmPayrollBarcodeOptions
 
         vli = New Infragistics.Win.ValueListItem
         vli.DisplayText = "By Days Worked"
-        vli.DataValue = JobPayGrade.PayTypes.Days
+        vli.DataValue = JobPayGrade.PayTypes.DaysWorked
         cmbAssignmentPayType.Items.Add(vli)
 
         ' The index set here must equal this item's position in Items. Reordering or inserting
         ' items means renumbering every SelectedIndex below.
-        If GlobalSettings.UserOptions.JobAssignmentBarcodePaymentMode("") = JobPayGrade.PayTypes.Days Then
+        If GlobalSettings.UserOptions.JobAssignmentBarcodePaymentMode("") = JobPayGrade.PayTypes.DaysWorked Then
             cmbAssignmentPayType.SelectedIndex = 0
         End If
 
@@ -80,10 +80,10 @@ Public Class frmPayrollBarcodeOptions
 
         vli = New Infragistics.Win.ValueListItem
         vli.DisplayText = "By Months (Overrideable)"
-        vli.DataValue = JobPayGrade.PayTypes.Months
+        vli.DataValue = JobPayGrade.PayTypes.MonthsOverrideable
         cmbAssignmentPayType.Items.Add(vli)
 
-        If GlobalSettings.UserOptions.JobAssignmentBarcodePaymentMode("") = JobPayGrade.PayTypes.Months Then
+        If GlobalSettings.UserOptions.JobAssignmentBarcodePaymentMode("") = JobPayGrade.PayTypes.MonthsOverrideable Then
             cmbAssignmentPayType.SelectedIndex = 4
         End If
 

@@ -237,14 +237,14 @@ Public Class frmPayrollPayEntry
         _JobPayGrades.DBFind(True, JobPayGradesList.DBFindEnum.All, 0)
         _Jobs.DBFind(True, ResidentWorkerJobList.DBFindEnum.All, 0, 0)
         LoadHourlyControlsCollection()
-        If Globals.GlobalSettings.UserOptions.PayrollDeductionFormat = FinancialEntity.PayrollDeductionFormat.Weekly Then
+        If Globals.GlobalSettings.UserOptions.PayrollDeductionFormat = FinancialEntity.PayrollDeductionFormat.WV Then
             ToggleHourlyEntry()
             ' This covers the calendar month ending the day before PayPeriodStart. If the period
             ' starts on the 1st and the prior month has 30 days, it spans the 1st through the 30th
             ' of that month.
             Dim PreviousMonthEndDate As Date = PayPeriodStart.Subtract(New TimeSpan(1, 0, 0, 0))
             Dim PreviousMonthStartDate As Date = PreviousMonthEndDate.Subtract(New TimeSpan(DateTime.DaysInMonth(PreviousMonthEndDate.Year, PreviousMonthEndDate.Month) - 1, 0, 0, 0))
-            PayrollDetails.DBFindByPayrollDates(True, PayrollDetailList.DBFindEnum.ByPayPeriod, 0, PreviousMonthStartDate, PreviousMonthEndDate)
+            PayrollDetails.DBFindByPayrollDates(True, PayrollDetailList.DBFindEnum.All, 0, PreviousMonthStartDate, PreviousMonthEndDate)
             ' Loads the transactions behind those details so SelectionChanged can skip voided ones
             ' and match them by JobAssignmentID.
             PreviousPayrolls.DBFind(True, TransactionList.DBFindEnum.TransactionIDInList, PayrollDetails.BuildTransactionIDList)
@@ -363,7 +363,7 @@ Public Class frmPayrollPayEntry
         Else
             Me.nmDaysWorked.Value = ja.UnpaidDaysWorked
         End If
-        If Globals.GlobalSettings.UserOptions.PayrollDeductionFormat = FinancialEntity.PayrollDeductionFormat.Weekly Then
+        If Globals.GlobalSettings.UserOptions.PayrollDeductionFormat = FinancialEntity.PayrollDeductionFormat.WV Then
             ' prevDate is the last day of the month before PayPeriodStart, and enddate is the
             ' first day of that month. The difference in their Sunday-based week numbers is 5 when
             ' that month touches six calendar weeks, and 4 when it touches five. For example, a
@@ -406,10 +406,10 @@ Public Class frmPayrollPayEntry
         Dim pg As JobPayGrade = _JobPayGrades.Find(ja.JobPayGradeID)
         ' An UnpaidDaysWorked of -1 was shown as 0 above. For salary grades it is replaced with
         ' the days assigned within the period.
-        If ja.UnpaidDaysWorked = -1 And pg.PayType = JobPayGrade.PayTypes.Salary Then Me.nmDaysWorked.Value = ja.AssignedDaysInPeriod(_PayPeriodStart, _PayPeriodEnd, _JobAssignments)
+        If ja.UnpaidDaysWorked = -1 And pg.PayType = JobPayGrade.PayTypes.DaysAssigned Then Me.nmDaysWorked.Value = ja.AssignedDaysInPeriod(_PayPeriodStart, _PayPeriodEnd, _JobAssignments)
         ' Under the Unpaid payroll method only the help label changes, and the inputs keep their
         ' current visibility.
-        If Globals.GlobalSettings.UserOptions.PayrollMethod <> Transaction.PayrollType.Unpaid Then
+        If Globals.GlobalSettings.UserOptions.PayrollMethod <> Transaction.PayrollType.ByUnpaidDaysWorked Then
             Me.lblFixedMonthHelp.Visible = False
             Select Case pg.PayType
                 Case JobPayGrade.PayTypes.HoursWorked
@@ -418,7 +418,7 @@ Public Class frmPayrollPayEntry
                     HideHourlyEntry()
 
             End Select
-            If pg.PayType = JobPayGrade.PayTypes.Salary Then
+            If pg.PayType = JobPayGrade.PayTypes.DaysAssigned Then
                 Me.nmDaysWorked.Visible = True
                 Me.lblDaysWorked.Visible = True
             Else
@@ -522,7 +522,7 @@ Public Class frmPayrollPayEntry
             ' The list is reloaded for the period after a change. Under Unpaid, the default unpaid
             ' days are reapplied to the reloaded list.
             Me._JobAssignments.DBFind(True, JobAssignmentsList.DBFindEnum.AllActiveByFacilityID, 0, Globals.GlobalSettings.CurrentFacility.FacilityID, Me.PayPeriodStart, Me.PayPeriodEnd, False)
-            If Globals.GlobalSettings.UserOptions.PayrollMethod() = Transaction.PayrollType.Unpaid Then
+            If Globals.GlobalSettings.UserOptions.PayrollMethod() = Transaction.PayrollType.ByUnpaidDaysWorked Then
                 Me._JobAssignments.AssignDefaultUnpaidDays(Me.PayPeriodStart, PayPeriodEnd)
 
             End If
@@ -544,7 +544,7 @@ Public Class frmPayrollPayEntry
             Dim tl As New TransactionList
             ' Assignments with linked transactions are terminated, and those without are deleted.
             ' In both cases the dates below are written.
-            tl.DBFind(True, TransactionList.DBFindEnum.ByLinkedJobAssignmentID, jaid.JobAssignmentID)
+            tl.DBFind(True, TransactionList.DBFindEnum.TransactionsByJobAssignmentID, jaid.JobAssignmentID)
             'See if any transactions were linked to the assignment
             If tl.Count > 0 Then
                 jaid.Terminate()
@@ -561,7 +561,7 @@ Public Class frmPayrollPayEntry
 
 
             Me._JobAssignments.DBFind(True, JobAssignmentsList.DBFindEnum.AllActiveByFacilityID, 0, Globals.GlobalSettings.CurrentFacility.FacilityID, Me.PayPeriodStart, Me.PayPeriodEnd, False)
-            If Globals.GlobalSettings.UserOptions.PayrollMethod() = Transaction.PayrollType.Unpaid Then
+            If Globals.GlobalSettings.UserOptions.PayrollMethod() = Transaction.PayrollType.ByUnpaidDaysWorked Then
                 Me._JobAssignments.AssignDefaultUnpaidDays(Me.PayPeriodStart, Me.PayPeriodEnd)
             End If
 

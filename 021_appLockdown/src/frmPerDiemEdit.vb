@@ -170,7 +170,7 @@ Public Class frmPerDiemEdit
         oCurItem.DisplayText = "Self"
         oCurItem.DataValue = _Resident.EntityID
         cmbPerDiem.Items.Add(oCurItem)
-        nEntitylist.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.PatientType)
+        nEntitylist.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.SiteFund)
         nEntitylist.ActivateFilter("", "Name ASC", DataViewRowState.CurrentRows)
         For Each oCurEntity In nEntitylist
             oCurItem = New Infragistics.Win.ValueListItem

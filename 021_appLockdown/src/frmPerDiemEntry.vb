@@ -23,7 +23,7 @@ Public Class frmPerDiemEntry
 
     Private Sub LoadPerDiemEntries()
         If _Resident IsNot Nothing Then
-            PerDiemEntries.DBFind(True, PerDiemList.DBFindEnum.Resident, _Resident.EntityID)
+            PerDiemEntries.DBFind(True, PerDiemList.DBFindEnum.ByEntityID, _Resident.EntityID)
         Else
             PerDiemEntries.Clear()
         End If
@@ -139,7 +139,7 @@ Public Class frmPerDiemEntry
 
     Private Sub frmPerDiemEntry_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         _CustomerSites.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Customer)
-        _Users.DBFind(UserList.DBFindEnum.CanSchedule, 0)
+        _Users.DBFind(UserList.DBFindEnum.AllUsers, 0)
 
     End Sub
 

@@ -73,7 +73,7 @@ Public Class frmPettyCash
                             ' The unnamed entity exists so the transaction has a PrimaryEntityID
                             ' and the report has an entity list.
                             fe = fel.NewEntity
-                            fe.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Other
+                            fe.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Vendor
                             fe.Name = ""
                             fe.PrimaryBankAccountID = _PettyCashDrawer.BankAccountID
 

@@ -36,9 +36,9 @@ Public Class frmPhoneCardSelection
         ' active warehouse nothing is selected and that lookup fails.
         LoadInventoryLocationCombo(cmbInventoryLocation, Nothing)
 
-        PG.DBFind(PropertyGroupList.DBFindEnum.GroupType, GlobalSettings.UserOptions.PhoneCardGroup)
+        PG.DBFind(PropertyGroupList.DBFindEnum.ByID, GlobalSettings.UserOptions.PhoneCardGroup)
         ' This assumes the phone card group lookup returned at least one group.
-        PhoneCardList.DBFind(True, ResidentPropertyList.DBFindEnum.ProperName, PG.Item(0).PropertyGroupID, 0, InventoryEntityID())
+        PhoneCardList.DBFind(True, ResidentPropertyList.DBFindEnum.ByGroupIDUnassigned, PG.Item(0).PropertyGroupID, 0, InventoryEntityID())
 
         If GlobalSettings.UserOptions.SortPhoneCardsByBatch Then
             ' The filter is applied before the loop so the combo lists cards in batch order, and
@@ -195,7 +195,7 @@ Public Class frmPhoneCardSelection
         Dim fe As FinancialEntity
         Dim fel As New FinancialEntityList
 
-        fel.DBFind(True, FinancialEntityList.DBFindEnum.AllActive, FinancialEntity.EntityGroupEnum.Warehouse, True)
+        fel.DBFind(True, FinancialEntityList.DBFindEnum.AllActive, FinancialEntity.EntityGroupEnum.Inventory, True)
         For Each fe In fel
             If fe.IsActive = True Then
                 ValueItem = New Infragistics.Win.ValueListItem

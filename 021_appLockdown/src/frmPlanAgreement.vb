@@ -260,10 +260,10 @@ Public Class frmPlanAgreement
         ' monthly payment and becomes InitialDebtAmount.
         nmDebtAmount.Value = _DebtTotal
 
-        _ResidentContacts.DBFind(ContactList.DBFindEnum.ByEntityID, _Resident.EntityID, Contact.ContactType.Inmate)
+        _ResidentContacts.DBFind(ContactList.DBFindEnum.ByEntityID, _Resident.EntityID, Contact.ContactType.Primary)
         ' The resident list holds both Inmate and Address contacts of the entity. Each call here
         ' that adds to a list already filled passes False first.
-        _ResidentContacts.DBFind(False, ContactList.DBFindEnum.ByEntityID, _Resident.EntityID, Contact.ContactType.Address)
+        _ResidentContacts.DBFind(False, ContactList.DBFindEnum.ByEntityID, _Resident.EntityID, Contact.ContactType.Primary)
 
         'verify that the resident contact id and entity id match
         'and if not add the contact id to the list to display.
@@ -350,8 +350,8 @@ Public Class frmPlanAgreement
         objResult = frm.ShowDialog(Me)
 
         If objResult = Windows.Forms.DialogResult.OK Then
-            _ResidentContacts.DBFind(ContactList.DBFindEnum.ByEntityID, _Resident.EntityID, Contact.ContactType.Inmate)
-            _ResidentContacts.DBFind(False, ContactList.DBFindEnum.ByEntityID, _Resident.EntityID, Contact.ContactType.Address)
+            _ResidentContacts.DBFind(ContactList.DBFindEnum.ByEntityID, _Resident.EntityID, Contact.ContactType.Primary)
+            _ResidentContacts.DBFind(False, ContactList.DBFindEnum.ByEntityID, _Resident.EntityID, Contact.ContactType.Primary)
             _ResidentContact = _ResidentContacts.Find(intTempID)
             LoadResidentContactsCombo(_ResidentContact.ContactID)
         End If
@@ -366,7 +366,7 @@ Public Class frmPlanAgreement
         'create a new contact for the resident
         With objNewcontact
             .EntityID = _Resident.EntityID
-            .Type = Contact.ContactType.Inmate
+            .Type = Contact.ContactType.Primary
         End With
 
         'save the current contact ID
@@ -381,8 +381,8 @@ Public Class frmPlanAgreement
         objResult = frm.ShowDialog(Me)
 
         If objResult = Windows.Forms.DialogResult.OK Then
-            _ResidentContacts.DBFind(ContactList.DBFindEnum.ByEntityID, _Resident.EntityID, Contact.ContactType.Inmate)
-            _ResidentContacts.DBFind(False, ContactList.DBFindEnum.ByEntityID, _Resident.EntityID, Contact.ContactType.Address)
+            _ResidentContacts.DBFind(ContactList.DBFindEnum.ByEntityID, _Resident.EntityID, Contact.ContactType.Primary)
+            _ResidentContacts.DBFind(False, ContactList.DBFindEnum.ByEntityID, _Resident.EntityID, Contact.ContactType.Primary)
             ' Sorting by ContactID descending makes Item(0) the highest ID. That row is taken as
             ' the contact just saved. The filter is removed before the list is enumerated below.
             _ResidentContacts.ActivateFilter("", "ContactID DESC", DataViewRowState.CurrentRows)
@@ -394,8 +394,8 @@ Public Class frmPlanAgreement
                 ' Every other Inmate-type contact is demoted to Address and written back one by
                 ' one. This leaves the new contact as the only Inmate-type one.
                 For Each objContact As Contact In _ResidentContacts
-                    If objContact.ContactID <> _ResidentContact.ContactID AndAlso objContact.Type = Contact.ContactType.Inmate Then
-                        objContact.Type = Contact.ContactType.Address
+                    If objContact.ContactID <> _ResidentContact.ContactID AndAlso objContact.Type = Contact.ContactType.Primary Then
+                        objContact.Type = Contact.ContactType.Primary
                         objContact.DBUpdate(Nothing)
                     End If
                 Next
@@ -585,7 +585,7 @@ Public Class frmPlanAgreement
                 ' and the resident has at least one Address contact. The first such contact is
                 ' used.
                 If GlobalSettings.UserOptions.PaymentPlanRTFAgreementForm Then
-                    col.DBFind(ContactList.DBFindEnum.ByEntityID, _Resident.EntityID, Contact.ContactType.Address)
+                    col.DBFind(ContactList.DBFindEnum.ByEntityID, _Resident.EntityID, Contact.ContactType.Primary)
 
                     If col.Count > 0 Then
                         objAccountInfo = col.Item(0)
@@ -767,7 +767,7 @@ Public Class frmPlanAgreement
             objEvent.UserID = GlobalSettings.CurrentUser.UserID
             ' The same comment is logged whatever was changed.
             objEvent.Comment = "Updated contact information on payment plan."
-            objEvent.Action = ResidentEvent.Actions.Payment_Plan_Setup
+            objEvent.Action = ResidentEvent.Actions.PlanCreated
             objEvent.DBNew(Nothing)
 
             'put the updated payment plan in the passed object in case it is needed by the calling procedure

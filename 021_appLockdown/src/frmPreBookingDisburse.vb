@@ -205,15 +205,15 @@ Public Class frmPreBookingDisburse
                 libLockdown.Globals.GlobalSettings.Database.JoinTransaction()
 
                 If optDisburse.CheckedItem.DataValue = "Check" Then
-                    CheckID = Me.PrimaryEntity.CheckDisbursement(libLockdown.Globals.GlobalSettings.Database, Nothing, UcCheck1.PayTo, UcCheck1.CheckNumber, _PreBookingAmount, UcCheck1.Comment, UcCheck1.PrintCheck,, libLockdown.modMisc.DateNow, libLockdown.modMisc.DateNow,,,, libLockdown.Globals.GlobalSettings.CashDrawer.BankAccountID)
+                    CheckID = Me.PrimaryEntity.CheckDisbursement(libLockdown.Globals.GlobalSettings.Database, Nothing, UcCheck1.PayTo, UcCheck1.CheckNumber, _PreBookingAmount, UcCheck1.Comment, UcCheck1.PrintCheck, False, libLockdown.modMisc.DateNow, libLockdown.modMisc.DateNow, "", 0, 0, libLockdown.Globals.GlobalSettings.CashDrawer.BankAccountID, False)
                 ElseIf optDisburse.CheckedItem.DataValue = "Cash" Then
-                    lCash = Me.PrimaryEntity.CashDisbursement(libLockdown.Globals.GlobalSettings.Database, Nothing, _PreBookingAmount, UcAdd1.Comment, , libLockdown.modMisc.DateNow, libLockdown.modMisc.DateNow,,)
+                    lCash = Me.PrimaryEntity.CashDisbursement(libLockdown.Globals.GlobalSettings.Database, Nothing, _PreBookingAmount, UcAdd1.Comment, False, libLockdown.modMisc.DateNow, libLockdown.modMisc.DateNow)
                 ElseIf optDisburse.CheckedItem.DataValue = "Split" Then
-                    lCash = Me.PrimaryEntity.CashDisbursement(libLockdown.Globals.GlobalSettings.Database, Nothing, nmSplitCashAmount.Value, UcCheck1.Comment, , libLockdown.modMisc.DateNow, libLockdown.modMisc.DateNow,,)
+                    lCash = Me.PrimaryEntity.CashDisbursement(libLockdown.Globals.GlobalSettings.Database, Nothing, nmSplitCashAmount.Value, UcCheck1.Comment, False, libLockdown.modMisc.DateNow, libLockdown.modMisc.DateNow)
                     ' The check gets only the remainder. For a balance of 100 with 40 in cash, the
                     ' check is 60. With 100 in cash, no check is written and CheckID stays 0.
                     If _PreBookingAmount - nmSplitCashAmount.Value > 0 Then
-                        CheckID = Me.PrimaryEntity.CheckDisbursement(libLockdown.Globals.GlobalSettings.Database, Nothing, UcCheck1.PayTo, UcCheck1.CheckNumber, _PreBookingAmount - nmSplitCashAmount.Value, UcCheck1.Comment, UcCheck1.PrintCheck,, libLockdown.modMisc.DateNow, libLockdown.modMisc.DateNow,,,, libLockdown.Globals.GlobalSettings.CashDrawer.BankAccountID)
+                        CheckID = Me.PrimaryEntity.CheckDisbursement(libLockdown.Globals.GlobalSettings.Database, Nothing, UcCheck1.PayTo, UcCheck1.CheckNumber, _PreBookingAmount - nmSplitCashAmount.Value, UcCheck1.Comment, UcCheck1.PrintCheck, False, libLockdown.modMisc.DateNow, libLockdown.modMisc.DateNow, "", 0, 0, libLockdown.Globals.GlobalSettings.CashDrawer.BankAccountID, False)
                     End If
                 ElseIf optDisburse.CheckedItem.DataValue = "Donate" Then
                     Dim ForfeitureFund As libLockdown.FinancialEntity = libLockdown.Globals.GlobalSettings.SiteFunds.Find(libLockdown.Globals.GlobalSettings.UserOptions.ForfeitureEntityID)
@@ -222,7 +222,7 @@ Public Class frmPreBookingDisburse
                         ' missing.
                         Throw New Exception("Missing resident forfeiture fund.")
                     End If
-                    lCash = Me.PrimaryEntity.BillInternal(Nothing, ForfeitureFund, _PreBookingAmount, "Pre-Booking Balance at Release Forfeiture", libLockdown.Transaction.BillTypeEnum.Other, libLockdown.Globals.GlobalSettings.CashDrawer.BankAccountID)
+                    lCash = Me.PrimaryEntity.BillInternal(Nothing, ForfeitureFund, _PreBookingAmount, "Pre-Booking Balance at Release Forfeiture", libLockdown.Transaction.BillTypeEnum.SalesFees, libLockdown.Globals.GlobalSettings.CashDrawer.BankAccountID)
                 End If
                 ' Both IDs are always passed. For Check, lCash stays 0. For Cash and Donate,
                 ' CheckID stays 0.
@@ -258,7 +258,7 @@ Public Class frmPreBookingDisburse
 
 
         Catch ex As Exception
-            Call modGeneral.EventLogEntry(Me.GetType, ex.Message)
+            Call modGeneral.EventLogEntry(Me.GetType, ex.Message, libLockdown.EventLogType.Error)
             Return False
         End Try
 

@@ -163,7 +163,7 @@ Public Class frmPropertyAssignment
                             Dim IsOK As Boolean = False
                             Dim Restrictions As String = ""
                             If ResidentProperty.IsAssignable(_Resident, Qty, Restrictions) = False Then
-                                If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.Resident_OverrideRestrictions_13) Then
+                                If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.PropertyOverrides) Then
                                     ' The default button is Cancel. Both No and Cancel leave IsOK
                                     ' False, so this group is skipped and the save moves on to the
                                     ' next row.
@@ -235,7 +235,7 @@ Public Class frmPropertyAssignment
 
     Public Function LoadFacilityProperty()
         ' Here we load property groups for the facility too, not just the property.
-        _PropertyGroups.DBFind(PropertyGroupList.DBFindEnum.ByPodID, 0)
+        _PropertyGroups.DBFind(PropertyGroupList.DBFindEnum.All, 0)
         ' Sorts the groups by name for display.
         _PropertyGroups.ActivateFilter("", "GroupName ASC", DataViewRowState.CurrentRows)
         BindGrid()
@@ -403,7 +403,7 @@ Public Class frmPropertyAssignment
     Public Sub LoadInventoryLocationCombo(ByVal Combo As Infragistics.Win.UltraWinEditors.UltraComboEditor, ByVal ComboLabel As Infragistics.Win.Misc.UltraLabel)
         ' gets the pod combo box
         Dim FacilityLocationEntityList As New FinancialEntityList()              'pod list
-        FacilityLocationEntityList.DBFind(True, FinancialEntityList.DBFindEnum.ByEntityType, FinancialEntity.EntityGroupEnum.FacilityLocation, True)      'find pods
+        FacilityLocationEntityList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory, True)      'find pods
         Dim Pod As FinancialEntity
         For Each Pod In FacilityLocationEntityList
             ' Only active locations are offered.

@@ -31,7 +31,7 @@ Public Class frmPropertyGroupEdit
 
         ' Taking away save button for
         ' anyone without the rights to save under user status.
-        If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.UserMaintenance_Resident) Then
+        If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ManagePropertyKits) Then
             ' Disabling the name box also blocks the Enter-key save path, so hiding the button is
             ' enough.
             cmdSave.Visible = False

@@ -44,7 +44,7 @@ Public Class frmPropertyKitItemsEdit
         ' Kit must be set before the form is shown; its ID is read here.
         _DisplayPropertyKitItems.DBFind(True, PropertyKitItemList.DBFindEnum.ByPropertyKitID, _PropertyKit.PropertyKitID)
         _Groups.DBFind(PropertyGroupList.DBFindEnum.All, 0)
-        _InventoryEntities.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Property, True)
+        _InventoryEntities.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory, True)
         _Vendors.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Vendor)
 
         ' Amount and quantity stay disabled until a group is chosen.

@@ -14,7 +14,7 @@ Public Class frmPropertyKitsEdit
         Try
             'LOAD FROM CURRENT USER IF ADMIN NOT ENABLED
             If _ShowAllKits Then
-                _PropertyKits.DBFind(True, PropertyKitList.DBFindEnum.ADMIN_AllUsers, Globals.GlobalSettings.CurrentUser.UserID)
+                _PropertyKits.DBFind(True, PropertyKitList.DBFindEnum.AvailableToUserAll, Globals.GlobalSettings.CurrentUser.UserID)
             Else
                 _PropertyKits.DBFind(True, PropertyKitList.DBFindEnum.AllActive, Globals.GlobalSettings.CurrentUser.UserID)
             End If
@@ -26,7 +26,7 @@ Public Class frmPropertyKitsEdit
             Dim Item As Infragistics.Win.ValueListItem
 
             'IF ADMIN DO TAKE GLOBALS ELSE DON'T
-            If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.PropertyKitsGlobalLevel) Then
+            If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ManagePropertyKits) Then
                 ' Users without the global permission never see global kits. Permitted users see
                 ' the global ones listed first.
                 _PropertyKits.ActivateFilter("IsGlobal = 0", "KitName ASC", DataViewRowState.CurrentRows)
@@ -175,7 +175,7 @@ Public Class frmPropertyKitsEdit
     End Sub
 
     Private Sub frmPropertyKitsEdit_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.PropertyKitsGlobalLevel) Then
+        If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ManagePropertyKits) Then
             Me.chkIsGlobal.Checked = False
             Me.chkIsGlobal.Visible = False
         Else

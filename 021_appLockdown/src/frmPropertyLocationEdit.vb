@@ -36,22 +36,22 @@ Public Class frmPropertyLocationEdit
 
     Private Sub ucPropertyLocationEdit_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim m_Location As Location
-        _Locations.DBFind(True, LocationList.DBFindEnum.BlockAndLot, 0)
+        _Locations.DBFind(True, LocationList.DBFindEnum.All, 0)
 
         ' The filter must be deactivated before the next one is applied.
-        _Locations.ActivateFilter("Type = " & libLockdown.Location.LocationType.Clubhouse, "Name ASC", DataViewRowState.CurrentRows)
+        _Locations.ActivateFilter("Type = " & libLockdown.Location.LocationType.PropertyLocation1, "Name ASC", DataViewRowState.CurrentRows)
         For Each m_Location In _Locations
             Me.lbLocation1.Items.Add(m_Location.Name)
         Next
         _Locations.DeactivateFilter()
 
-        _Locations.ActivateFilter("Type = " & libLockdown.Location.LocationType.StoreAndCash, "Name ASC", DataViewRowState.CurrentRows)
+        _Locations.ActivateFilter("Type = " & libLockdown.Location.LocationType.PropertyLocation2, "Name ASC", DataViewRowState.CurrentRows)
         For Each m_Location In _Locations
             Me.lbLocation2.Items.Add(m_Location.Name)
         Next
         _Locations.DeactivateFilter()
 
-        _Locations.ActivateFilter("Type = " & libLockdown.Location.LocationType.Other, "Name ASC", DataViewRowState.CurrentRows)
+        _Locations.ActivateFilter("Type = " & libLockdown.Location.LocationType.PropertyLocation3, "Name ASC", DataViewRowState.CurrentRows)
         For Each m_Location In _Locations
             Me.lbLocation3.Items.Add(m_Location.Name)
         Next
@@ -66,7 +66,7 @@ Public Class frmPropertyLocationEdit
             libLockdown.Globals.GlobalSettings.Database.JoinTransaction()
 
             'Delete all location records
-            _Locations.DBFind(True, LocationList.DBFindEnum.BlockAndLot, 0)
+            _Locations.DBFind(True, LocationList.DBFindEnum.All, 0)
             ' Walks backwards so the indexes still left to visit stay valid if a delete removes
             ' its item from the list.
             For i As Integer = _Locations.Count - 1 To 0 Step -1
@@ -78,21 +78,21 @@ Public Class frmPropertyLocationEdit
             For Each strItem As String In Me.lbLocation1.Items
                 m_Loc = _Locations.NewLocation
                 m_Loc.Name = strItem
-                m_Loc.Type = libLockdown.Location.LocationType.Clubhouse
+                m_Loc.Type = libLockdown.Location.LocationType.PropertyLocation1
                 m_Loc.DBNew()
             Next
 
             For Each strItem As String In Me.lbLocation2.Items
                 m_Loc = _Locations.NewLocation
                 m_Loc.Name = strItem
-                m_Loc.Type = libLockdown.Location.LocationType.StoreAndCash
+                m_Loc.Type = libLockdown.Location.LocationType.PropertyLocation2
                 m_Loc.DBNew()
             Next
 
             For Each strItem As String In Me.lbLocation3.Items
                 m_Loc = _Locations.NewLocation
                 m_Loc.Name = strItem
-                m_Loc.Type = libLockdown.Location.LocationType.Other
+                m_Loc.Type = libLockdown.Location.LocationType.PropertyLocation3
                 m_Loc.DBNew()
             Next
 

@@ -22,7 +22,7 @@ Public Class frmReceiveSettlementCheck
                 Exit Sub
             End If
 
-            _Funds.DBFind(True, FinancialEntityList.DBFindEnum.dbfEntityTypeID, FinancialEntity.EntityGroupEnum.Deposit)
+            _Funds.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.SiteFund)
             lResBookingID = FinancialEntity.ReceiveSettlement(CLng(txtCheckNumber.Text), "", _SettlementID)
             ' A booking ID above zero means the receipt was recorded; zero or less is reported as
             ' not found.

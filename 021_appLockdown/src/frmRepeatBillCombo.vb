@@ -114,13 +114,13 @@ Public Class frmRepeatBillCombo
                         ' split. Grid totals are in dollars and the parameters take cents, so 7.50
                         ' becomes 750.
                         If Ven.CollectSalesTax = True Then
-                            CurParam.Type = libLockdown.Transaction.BillTypeEnum.NonTaxableAndTaxableBill
+                            CurParam.Type = libLockdown.Transaction.BillTypeEnum.SalesFeesWithSalesTax
                             CurParam.SalesTaxInPrice = Ven.SalesTaxInPrice
                             CurParam.NonTaxableAmount = 0
                             CurParam.TaxableAmount = row.Cells("TotalAmount").Value * 100
                             CurParam.TaxPercent = Ven.SalesTaxPercent
                         Else
-                            CurParam.Type = libLockdown.Transaction.BillTypeEnum.NonTaxableBill
+                            CurParam.Type = libLockdown.Transaction.BillTypeEnum.SalesFees
                             CurParam.NonTaxableAmount = row.Cells("TotalAmount").Value * 100
                             CurParam.TaxableAmount = 0
                         End If
@@ -155,7 +155,7 @@ Public Class frmRepeatBillCombo
                             Restriction.ActivateFilter("IsActive = TRUE", "", DataViewRowState.CurrentRows)
                             If Not Restriction Is Nothing Then
                                 If Restriction.Count > 0 Then
-                                    RestrictionAssignmentList.DBFind(libLockdown.RestrictionAssignmentList.DBFindEnum.RestrictionID, Restriction(0).RestrictionID)
+                                    RestrictionAssignmentList.DBFind(libLockdown.RestrictionAssignmentList.DBFindEnum.ByRestrictionIDActive, Restriction(0).RestrictionID)
                                     RestrictionRuleList.DBFind(True, libLockdown.RestrictionRuleList.DBFindEnum.ByRestrictionID, Restriction(0).RestrictionID)
 
                                     If Not RestrictionAssignmentList Is Nothing Then

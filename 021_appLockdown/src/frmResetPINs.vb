@@ -90,7 +90,7 @@ Public Class frmResetPINs
                 Next
                 idListStr.Append(")")
 
-                flPIN.DBFind(True, FinancialEntityList.DBFindEnum.ResidentListForPINReset, idListStr.ToString())
+                flPIN.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, idListStr.ToString())
 
 
                 'Print PIN report

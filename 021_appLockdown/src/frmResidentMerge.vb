@@ -48,7 +48,7 @@ Public Class frmResidentMerge
             Dim f As New RestrictionList
             Dim residents As New FinancialEntityList
 
-            f.dbfind(RestrictionList.DBFindEnum.Description, Globals.GlobalSettings.UserOptions.PrimaryResidentRestriction)
+            f.dbfind(RestrictionList.DBFindEnum.ByID, Globals.GlobalSettings.UserOptions.PrimaryResidentRestriction)
             ' Only residents under the user's primary resident restriction are loaded, so both IDs
             ' must appear in this list for the accounts to count as being in the same facility.
             residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.EntityName, FinancialEntity.EntityGroupEnum.Resident, Nothing, Nothing, f, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)

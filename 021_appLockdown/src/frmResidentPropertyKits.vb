@@ -88,7 +88,7 @@ Public Class frmResidentPropertyKits
         ' deactivated before the next one is applied, so a level never sees another level's
         ' filter.
         objLocations.DBFind(True, libLockdown.LocationList.DBFindEnum.All, 0)
-        objLocations.ActivateFilter("Type = " & libLockdown.Location.LocationType.Resident)
+        objLocations.ActivateFilter("Type = " & libLockdown.Location.LocationType.PropertyLocation1)
 
         cmbLoc1.Items.Clear()
         cmbLoc2.Items.Clear()
@@ -251,7 +251,7 @@ Public Class frmResidentPropertyKits
         txtBatchNo.Text = ""
 
         ' Users without the assign right can view the form but get no Save button.
-        If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.Ledger_LedgerPropertyAssign) Then
+        If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ResidentProperty) Then
             txtLocation1.Enabled = False
             txtLocation2.Enabled = False
             txtLocation3.Enabled = False
@@ -321,7 +321,7 @@ Public Class frmResidentPropertyKits
                     'check for enough inventory to fulfill order
 
                     If objItem.Group.IsInventoryTracked Then
-                        NewPropertyList.DBFind(True, ResidentPropertyList.DBFindEnum.AvailableInventory, objItem.GroupID, 0, objItem.InventoryEntityID)
+                        NewPropertyList.DBFind(True, ResidentPropertyList.DBFindEnum.ByGroupIDUnassigned, objItem.GroupID, 0, objItem.InventoryEntityID)
                         ' For example, a kit item with Qty 3 and only 2 available records stops
                         ' the whole kit.
                         If NewPropertyList.Count < objItem.Qty Then
@@ -337,7 +337,7 @@ Public Class frmResidentPropertyKits
                         ' item's full kit quantity.
                         Dim objNewProp As libLockdown.ResidentProperty = NewPropertyList(0)
                         If Not objNewProp.IsAssignable(_Resident, objItem.Qty, RestrictError) Then
-                            If Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.OverrideRestrictions) Then
+                            If Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.PropertyOverrides) Then
                                 ' The default button is Cancel, so pressing Enter does not
                                 ' override the limit.
                                 Dim result As DialogResult = MessageBox.Show("CANNOT ISSUE: " & objItem.ItemDescription & vbNewLine & vbNewLine & "Restriction: " & RestrictError & vbNewLine & vbNewLine & "Do you want to override the limit?", "WARNING: PROPERTY LIMIT",

@@ -36,7 +36,7 @@ Public Class frmResidentSmartCard
             If _SmartCard Is Nothing Then
                 _CardFound = False
                 _Message = "Smart Card is not found, please check your reader and try again."
-            ElseIf scerror.ErrorCode <> ISmartCardErrorsInterface.SmartCardErrors.SmartCardNoError Then
+            ElseIf scerror.ErrorCode <> ISmartCardErrorsInterface.SmartCardErrorEnum.Success Then
                 _CardFound = False
                 _Message = scerror.ErrorMessage
             Else
@@ -49,14 +49,14 @@ Public Class frmResidentSmartCard
                         Select Case Mode
                             Case ISmartCard.SmartCardModeEnum.Assign
                                 cm = " assign the Smart Card to the resident."
-                            Case ISmartCard.SmartCardModeEnum.Removal
+                            Case ISmartCard.SmartCardModeEnum.Release
                                 cm = " release the Smart Card from the resident."
-                            Case ISmartCard.SmartCardModeEnum.Revocation
+                            Case ISmartCard.SmartCardModeEnum.FoundCard
                                 cm = " refund any balance and return the Smart Card to inventory."
                         End Select
 
                         ' Lookup mode only displays the holder and balance, so Save stays hidden.
-                        If Mode <> ISmartCard.SmartCardModeEnum.Return Then
+                        If Mode <> ISmartCard.SmartCardModeEnum.Inquiry Then
                             _Message = "Click 'Save' to" & cm
                             cmdSave.Visible = True
                         Else
@@ -72,7 +72,7 @@ Public Class frmResidentSmartCard
                                 ' unassigned. No match means the card's stored resident ID is
                                 ' shown as unknown.
                                 Dim tmpProperty As New ResidentPropertyList()
-                                tmpProperty.DBFind(True, ResidentPropertyList.DBFindEnum.SmartCardItem, GlobalSettings.UserOptions.SmartCardPropertyGroupID(""), 0, GlobalSettings.UserOptions.SmartCardPropertyInventoryID(""))
+                                tmpProperty.DBFind(True, ResidentPropertyList.DBFindEnum.ByGroupID, GlobalSettings.UserOptions.SmartCardPropertyGroupID(""), 0, GlobalSettings.UserOptions.SmartCardPropertyInventoryID(""))
                                 tmpProperty.ActivateFilter("ItemNumber = '" & _SmartCard.CSN & "'", "", DataViewRowState.CurrentRows)
                                 If tmpProperty.Count > 0 Then
                                     _Message = "Resident: Unassigned" & vbCrLf & _
@@ -146,13 +146,13 @@ Public Class frmResidentSmartCard
                     Else
                         MsgBox(scm, MsgBoxStyle.Critical)
                     End If
-                Case ISmartCard.SmartCardModeEnum.Removal
+                Case ISmartCard.SmartCardModeEnum.Release
                     Dim InvList As New FinancialEntityList
-                    InvList.DBFind(True, FinancialEntityList.DBFindEnum.Entity, FinancialEntity.EntityGroupEnum.PropertyItems, 0, False)
+                    InvList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory, 0, False)
                     Dim InvEntity As FinancialEntity = InvList.Find(CLng(GlobalSettings.UserOptions.SmartCardPropertyInventoryID("")))
                     Dim BalanceReturned As Integer
 
-                    If Resident.RemoveSmartCard(_SmartCard, ISmartCard.RemoveSmartCardType.Removal, InvEntity, BalanceReturned, scm) = True Then
+                    If Resident.RemoveSmartCard(_SmartCard, ISmartCard.RemoveSmartCardType.Release, InvEntity, BalanceReturned, scm) = True Then
                         MsgBox("The Smart Card was successfully removed from the resident. " & MoneyFormat(BalanceReturned) & " returned.")
                         ' Setting DialogResult tells the caller whether the removal succeeded.
                         DialogResult = System.Windows.Forms.DialogResult.OK
@@ -160,7 +160,7 @@ Public Class frmResidentSmartCard
                         MsgBox(scm, MsgBoxStyle.Critical)
                         DialogResult = System.Windows.Forms.DialogResult.Cancel
                     End If
-                Case ISmartCard.SmartCardModeEnum.Revocation
+                Case ISmartCard.SmartCardModeEnum.FoundCard
 
                     ' Revocation replaces the Resident passed in with the card's previous
                     ' assignee, who receives the refund. Every path in this branch closes the
@@ -199,7 +199,7 @@ Public Class frmResidentSmartCard
     Private Sub _SmartCard_cardremoved(sender As Object, e As System.EventArgs) Handles _SmartCard.cardremoved
         ' Only lookup mode resumes polling when the card is pulled, so the next card can be read.
         ' In the other modes the dialog stays on the card it found.
-        If Mode = ISmartCard.SmartCardModeEnum.Return And _FormTimer.Enabled = False Then
+        If Mode = ISmartCard.SmartCardModeEnum.Inquiry And _FormTimer.Enabled = False Then
             ' Both flags are cleared so the next tick starts a fresh scan.
             _CardFound = False
             _CheckingForCard = False

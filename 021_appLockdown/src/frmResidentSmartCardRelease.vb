@@ -125,7 +125,7 @@ Public Class frmResidentSmartCardRelease
 
                     Dim SmartCardForm As New frmResidentSmartCard
                     SmartCardForm.Resident = _Resident
-                    SmartCardForm.Mode = ISmartCard.SmartCardModeEnum.Transfer
+                    SmartCardForm.Mode = ISmartCard.SmartCardModeEnum.Assign
                     SmartCardForm.StartPosition = FormStartPosition.CenterParent
                     ' The save counts as done only when the transfer dialog returns OK.
                     Result = SmartCardForm.ShowDialog(Me)

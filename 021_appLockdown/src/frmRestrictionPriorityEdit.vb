@@ -23,7 +23,7 @@ Public Class frmRestrictionPriorityEdit
     Private Sub frmRestrictionPriorityEdit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         If Me.DesignMode Then Exit Sub
         Dim objRestrictions As New RestrictionList
-        objRestrictions.DBFind(RestrictionList.DBFindEnum.FindPriorityNotEqual, "0")
+        objRestrictions.DBFind(RestrictionList.DBFindEnum.AllWithPriorityLvl, "0")
         For Each rx As Restriction In objRestrictions
             _Ordered.Add(rx)
         Next

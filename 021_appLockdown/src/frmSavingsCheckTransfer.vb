@@ -52,8 +52,8 @@ Public Class frmSavingsCheckTransfer
         End If
         ' This appends to the designer text, so it relies on Load running only once.
         lblSplitAmount.Text = lblSplitAmount.Text + " " + modGeneral.MoneyFormat(_CheckAmount)
-        _VoluntaryBalance = _Resident.GetResidentAccountBalance(libLockdown.ResidentBalanceType.ResidentBalanceTypeEnum.Voluntary, _BankAccount.BankAccountID)
-        _MandatoryBalance = _Resident.GetResidentAccountBalance(libLockdown.ResidentBalanceType.ResidentBalanceTypeEnum.Mandatory, _BankAccount.BankAccountID)
+        _VoluntaryBalance = _Resident.GetResidentAccountBalance(libLockdown.ResidentBalanceType.ResidentBalanceTypeEnum.SavingsSecondary, _BankAccount.BankAccountID)
+        _MandatoryBalance = _Resident.GetResidentAccountBalance(libLockdown.ResidentBalanceType.ResidentBalanceTypeEnum.Savings, _BankAccount.BankAccountID)
         _MainBalance = _Resident.GetResidentAccountBalance(libLockdown.ResidentBalanceType.ResidentBalanceTypeEnum.Main, _BankAccount.BankAccountID)
         ' Balances are held in hundredths but MaxValue is in whole units, so 12345 becomes 123.45
         ' and no amount can go above its balance.

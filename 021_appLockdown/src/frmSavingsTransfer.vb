@@ -72,17 +72,17 @@ Public Class frmSavingsTransfer
 
         ' A type is offered if its option is on or it holds a positive balance, so balances left
         ' after an option is turned off can still be withdrawn.
-        If MandatorySavingsEnabled() OrElse Resident.GetResidentAccountBalance(ResidentBalanceType.ResidentBalanceTypeEnum.MandatorySavings, SavingsBankAccountID) > 0 Then
+        If MandatorySavingsEnabled() OrElse Resident.GetResidentAccountBalance(ResidentBalanceType.ResidentBalanceTypeEnum.Savings, SavingsBankAccountID) > 0 Then
             Dim item As New Infragistics.Win.ValueListItem
             item.DisplayText = "Mandatory Savings"
-            item.DataValue = ResidentBalanceType.ResidentBalanceTypeEnum.MandatorySavings
+            item.DataValue = ResidentBalanceType.ResidentBalanceTypeEnum.Savings
             cmbSavingsType.Items.Add(item)
         End If
 
-        If GlobalSettings.UserOptions.VoluntarySavingsEnabled() OrElse Resident.GetResidentAccountBalance(ResidentBalanceType.ResidentBalanceTypeEnum.VoluntarySavings, SavingsBankAccountID) > 0 Then
+        If GlobalSettings.UserOptions.VoluntarySavingsEnabled() OrElse Resident.GetResidentAccountBalance(ResidentBalanceType.ResidentBalanceTypeEnum.SavingsSecondary, SavingsBankAccountID) > 0 Then
             Dim item As New Infragistics.Win.ValueListItem
             item.DisplayText = "Voluntary Savings"
-            item.DataValue = ResidentBalanceType.ResidentBalanceTypeEnum.VoluntarySavings
+            item.DataValue = ResidentBalanceType.ResidentBalanceTypeEnum.SavingsSecondary
             cmbSavingsType.Items.Add(item)
         End If
 
@@ -101,8 +101,8 @@ Public Class frmSavingsTransfer
         ' A savings type whose option is off is listed only because it still holds a balance. It
         ' can only be drawn from, so the direction is forced to "from savings" and the toggle is
         ' locked.
-        If (cmbSavingsType.SelectedItem.DataValue = ResidentBalanceType.ResidentBalanceTypeEnum.MandatorySavings And Not MandatorySavingsEnabled) OrElse _
-                (cmbSavingsType.SelectedItem.DataValue = ResidentBalanceType.ResidentBalanceTypeEnum.VoluntarySavings And Not GlobalSettings.UserOptions.VoluntarySavingsEnabled) OrElse _
+        If (cmbSavingsType.SelectedItem.DataValue = ResidentBalanceType.ResidentBalanceTypeEnum.Savings And Not MandatorySavingsEnabled) OrElse _
+                (cmbSavingsType.SelectedItem.DataValue = ResidentBalanceType.ResidentBalanceTypeEnum.SavingsSecondary And Not GlobalSettings.UserOptions.VoluntarySavingsEnabled) OrElse _
                 (cmbSavingsType.SelectedItem.DataValue = ResidentBalanceType.ResidentBalanceTypeEnum.SavingsMedical And Not GlobalSettings.UserOptions.MedicalSavingsEnabled) Then
             cmdTransferType.Enabled = False
             If _TransferToSavings Then

@@ -39,7 +39,7 @@ Public Class frmSelectBankAccounts
 
         ' The list is filled only while empty, so loading again adds no duplicate accounts.
         If listBankAccounts.Items.Count < 1 Then
-            _BankAccounts.DBFind(BankAccountList.DBFindEnum.ByActiveStatus, 0)
+            _BankAccounts.DBFind(BankAccountList.DBFindEnum.All, 0)
             For Each _BankAccount In _BankAccounts
                 _ValueList = New Infragistics.Win.ValueListItem
                 _ValueList.DisplayText = _BankAccount.AccountName

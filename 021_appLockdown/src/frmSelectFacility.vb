@@ -21,7 +21,7 @@ Public Class frmSelectFacility
 
     Private Sub LoadFacilityCombo()
         Dim [oF] As New FacilityList
-        [oF].DBFind(FacilityList.DBFindEnum.AllExceptDeleted, 0)
+        [oF].DBFind(FacilityList.DBFindEnum.All, 0)
 
         Dim vli As New Infragistics.Win.ValueListItem
         Dim i As Integer

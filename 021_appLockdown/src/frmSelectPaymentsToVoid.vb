@@ -10,7 +10,7 @@ Public Class frmSelectPaymentsToVoid
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
-        If Transaction.Type = TransactionType.Billing Then
+        If Transaction.Type = libLockdown.Transaction.TransactionType.Bill Then
             UcTransactionList1.StartForBillPayments(CInt(Transaction.TransactionID))
             Me.TransactionID = CInt(Transaction.TransactionID)
             txtComment.Text = "Voiding debt payments for Bill " & Me.TransactionID

@@ -34,9 +34,9 @@ Public Class frmSelectPricelists
 
     Private Sub LoadPriceLists()
         Dim trusted As Boolean = False
-        If libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.DebitCardManager) Then trusted = True
+        If libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.DebitCards) Then trusted = True
 
-        PriceLists.DBFind(PriceListList.DBFindEnum.DebitCardManager, 0)
+        PriceLists.DBFind(PriceListList.DBFindEnum.All, 0)
 
         PriceLists.ActivateFilter(, "Name ASC")
 

@@ -43,8 +43,8 @@ Public Class frmSensitiveSearchFieldEdit
                 Me.StoredField = New SensitiveSearchFormatStruct
             End If
             Me.StoredField.FieldType = CType(Me.cmbSearchField.SelectedItem.DataValue, SensitiveSearchFieldEnum)
-            If Me.StoredField.FieldType = SensitiveSearchFieldEnum.FDate_DDMMYYYY OrElse _
-                Me.StoredField.FieldType = SensitiveSearchFieldEnum.FDate_YYYYMMDD Then
+            If Me.StoredField.FieldType = SensitiveSearchFieldEnum.Birthday OrElse _
+                Me.StoredField.FieldType = SensitiveSearchFieldEnum.Booking_Date Then
                 ' Date types take their length from the validated pattern, since the length
                 ' dropdown is hidden for them.
                 Me.StoredField.Length = Me._DateLength
@@ -182,13 +182,13 @@ Public Class frmSensitiveSearchFieldEdit
                 ' capped by CalculateTrueMax.
                 Dim ResEXL As Int32 = Globals.GlobalSettings.UserOptions.ResidentIDDigits()
                 Return ResEXL
-            Case SensitiveSearchFieldEnum.FArrivalDepartureGroup
+            Case SensitiveSearchFieldEnum.Letter_or_Character
                 Return MaxFieldLengthLetter
             Case SensitiveSearchFieldEnum.Gender
                 Return MaxFieldLengthLetter
             Case SensitiveSearchFieldEnum.SSN
                 Return MaxFieldLengthSSN
-            Case SensitiveSearchFieldEnum.FDate_DDMMYYYY, SensitiveSearchFieldEnum.FDate_YYYYMMDD
+            Case SensitiveSearchFieldEnum.Birthday, SensitiveSearchFieldEnum.Booking_Date
                 Return MaxFieldLengthDate
             Case Else
                 Return MaxFieldLength
@@ -210,7 +210,7 @@ Public Class frmSensitiveSearchFieldEdit
     Private Function GetMaxLengthForValue() As Int32
 
         Select Case CType(Me.cmbSearchField.SelectedItem.DataValue, SensitiveSearchFieldEnum)
-            Case SensitiveSearchFieldEnum.FArrivalDepartureGroup
+            Case SensitiveSearchFieldEnum.Letter_or_Character
                 Return MaxValueLengthLetter
             Case Else
                 ' Every type except arrival/departure group gets the 8-character limit used for
@@ -223,9 +223,9 @@ Public Class frmSensitiveSearchFieldEdit
     Private Function GetValueLabelName() As String
 
         Select Case CType(Me.cmbSearchField.SelectedItem.DataValue, SensitiveSearchFieldEnum)
-            Case SensitiveSearchFieldEnum.FArrivalDepartureGroup
+            Case SensitiveSearchFieldEnum.Letter_or_Character
                 Return "Value:"
-            Case SensitiveSearchFieldEnum.FDate_DDMMYYYY, SensitiveSearchFieldEnum.FDate_YYYYMMDD
+            Case SensitiveSearchFieldEnum.Birthday, SensitiveSearchFieldEnum.Booking_Date
                 Return "Format (ddMMyyyy):"
             Case Else
                 Return "Format:"
@@ -238,11 +238,11 @@ Public Class frmSensitiveSearchFieldEdit
         ' Arrival/departure group and date types show only the value box. FTermID shows neither
         ' control, and all other types show only the length dropdown.
         Select Case CType(Me.cmbSearchField.SelectedItem.DataValue, SensitiveSearchFieldEnum)
-            Case SensitiveSearchFieldEnum.FArrivalDepartureGroup
+            Case SensitiveSearchFieldEnum.Letter_or_Character
                 Return EditMode = TypeEditMode.FieldValue
-            Case SensitiveSearchFieldEnum.FTermID
+            Case SensitiveSearchFieldEnum.Other
                 Return False
-            Case SensitiveSearchFieldEnum.FDate_DDMMYYYY, SensitiveSearchFieldEnum.FDate_YYYYMMDD
+            Case SensitiveSearchFieldEnum.Birthday, SensitiveSearchFieldEnum.Booking_Date
                 Return EditMode = TypeEditMode.FieldValue
             Case Else
                 Return EditMode = TypeEditMode.Length
@@ -265,9 +265,9 @@ Public Class frmSensitiveSearchFieldEdit
                 ValidEXL = False
             Else
                 Select Case SelectedType
-                    Case SensitiveSearchFieldEnum.FArrivalDepartureGroup
+                    Case SensitiveSearchFieldEnum.Letter_or_Character
                         ValidEXL = IsAlphaNumeric(ValueEXL)
-                    Case SensitiveSearchFieldEnum.FDate_DDMMYYYY, SensitiveSearchFieldEnum.FDate_YYYYMMDD
+                    Case SensitiveSearchFieldEnum.Birthday, SensitiveSearchFieldEnum.Booking_Date
                         If IsDateFormat(ValueEXL) = True Then
                             Dim DayCountEXL As Int32 = 0
                             Dim DayValidEXL As Boolean = IsDateFormatValid(ValueEXL, DateFormatTypeEnum.Day, DayCountEXL)

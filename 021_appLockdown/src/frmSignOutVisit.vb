@@ -129,13 +129,13 @@ Partial Public Class frmSignOutVisit
         tmEnd.Text = VisitEndTime
 
         ' These rights match the checks in cmdSave_Click, so read-only fields are never sent.
-        If CurrentUser.IsAllowed(UserAccessFlag.OverrideVisitSignInTime) = False Then
+        If GlobalSettings.CurrentUser.IsAllowed(UserAccessFlag.OverrideVisitSignInTime) = False Then
             SignInTimeReadOnly = True
             tmStart.ReadOnly = True
             dtStartDate.ReadOnly = True
         End If
 
-        If CurrentUser.IsAllowed(UserAccessFlag.EnterVisitSignOutTime) = False Then
+        If GlobalSettings.CurrentUser.IsAllowed(UserAccessFlag.EnterVisitSignOutTime) = False Then
             SignOutTimeReadOnly = True
             tmEnd.ReadOnly = True
             dtEndDate.ReadOnly = True

@@ -172,7 +172,7 @@ Public Class frmSignature
                         gpImage.Save(ms, System.Drawing.Imaging.ImageFormat.Bmp)
                         ' The stream is rewound so Update reads the image from its first byte.
                         ms.Position = 0
-                        libLockdown.SharedDocument.Update(ms, FileName, libLockdown.SharedDocument.FileTypes.Corporation, #1/1/1900#)
+                        libLockdown.SharedDocument.Update(ms, FileName, libLockdown.SharedDocument.FileTypes.Signature, #1/1/1900#)
                     End Using
                 End If
             End If

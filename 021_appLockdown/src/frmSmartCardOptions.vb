@@ -118,7 +118,7 @@ Public Class frmSmartCardOptions
         Dim i As Integer = 0
         Dim pg As PropertyGroup
         Dim PropertyGroupList As New PropertyGroupList
-        PropertyGroupList.DBFind(PropertyGroupList.DBFindEnum.Find_GetAllParts, 0)
+        PropertyGroupList.DBFind(PropertyGroupList.DBFindEnum.All, 0)
 
         Dim li As New Infragistics.Win.ValueListItem
         li.DisplayText = " "

@@ -343,7 +343,7 @@ Public Class frmStationConfig
     Private Sub LogToFile(ByVal Message As String)
         Debug.WriteLine("Test Message:  " & Message)
         Dim objDiagLog As DiagnosticLog
-        objDiagLog = New DiagnosticLog(DiagnosticLog.Source.C_Source_AutoUpdate, False)
+        objDiagLog = New DiagnosticLog(DiagnosticLog.Source.Lockdown, False)
         objDiagLog.LogFolder = Environment.CurrentDirectory
         objDiagLog.WriteEntry(Message)
     End Sub

@@ -72,7 +72,7 @@ Public Class frmTransPictureView
         If GlobalSettings.UserOptions.ATMTransactionPictureWS Then
             Dim WS As ILockdownTransferSvc = libLockdown.ServiceWrappers.GetLockdownTransfer
             Dim m As New MemoryStream
-            Dim Picture As ILockdownTransferwsGetTransactionPictureResponse
+            Dim Picture As LockdownTransfer.ILockdownTransferwsGetTransactionPictureResponse
             Dim ImageOffset As Long = 0
             Do
                 Picture = WS.GetTransactionPicture(FileName, ImageOffset)

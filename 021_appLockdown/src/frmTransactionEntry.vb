@@ -206,7 +206,7 @@ Public Class frmTransactionEntry
     Private Sub LoadBankAccounts()
         Dim lvi As ValueListItem
         Dim lstAccounts As New BankAccountList
-        lstAccounts.DBFind(BankAccountList.DBFindEnum.ActiveAndUseAsDrawer, "0")
+        lstAccounts.DBFind(BankAccountList.DBFindEnum.All, "0")
 
         cmbBankAccount.Items.Clear()
         lstAccounts.ActivateFilter("", "BankAccountName ASC", DataViewRowState.CurrentRows)

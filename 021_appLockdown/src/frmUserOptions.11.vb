@@ -108,7 +108,7 @@ Partial Public Class frmUserOptions
             ' All products are loaded once before the loop; a vendor product whose ProductID is
             ' not found in this list is removed.
             productList.DBFind(True, ProductList.DBFindEnum.All, 0)
-            vendorProductList.DBFind(VendorProductList.DBFindEnum.eVendor, 0)
+            vendorProductList.DBFind(VendorProductList.DBFindEnum.All, 0)
 
             vendorProductEnum = vendorProductList.GetLockedEnumerator
 
@@ -210,7 +210,7 @@ Partial Public Class frmUserOptions
                     If (ProductUPCList.Count > 0) Then
 
                         ' Find the main product recorded on the Kitted Products table
-                        KitList.DBFind(KitProductsList.DBFindEnum.eBulkProductID, BulkProduct.ProductID)
+                        KitList.DBFind(KitProductsList.DBFindEnum.ByKitID, BulkProduct.ProductID)
 
                         ' Error if not found
                         If KitList.Count <> 1 Then
@@ -273,7 +273,7 @@ Partial Public Class frmUserOptions
         ' Starts at 1 because position 0 is the blank entry added below.
         Dim index As Integer = 1
 
-        contactList.DBFind(ContactList.DBFindEnum.eContactIsEmployee, 0)
+        contactList.DBFind(ContactList.DBFindEnum.ByEntityID, 0)
         ' ContactID is the last sort key so employees with the same name keep a fixed order.
         contactList.ActivateFilter("", "LastName ASC, FirstName ASC, ContactID ASC", DataViewRowState.CurrentRows)
         contactList.FilterUpdateEnable()

@@ -333,9 +333,9 @@ Partial Public Class frmUserOptions
                                     pfee = False
                                     ' A GLTransferOut child going to the drawer's fee fund means
                                     ' the fee was already charged for this transaction.
-                                    pfl.DBFind(True, TransactionList.DBFindEnum.ParentID, ct.TransactionID)
+                                    pfl.DBFind(True, TransactionList.DBFindEnum.ChildTransactions, ct.TransactionID)
                                     For Each SubTran As Transaction In pfl
-                                        If SubTran.Type = TransactionType.GLTransferOut And SubTran.SecEntityID = CashDrawer.BankingFeeFundID Then
+                                        If SubTran.Type = libLockdown.Transaction.TransactionType.Bill And SubTran.SecEntityID = CashDrawer.BankingFeeFundID Then
                                             pfee = True
                                         End If
                                     Next

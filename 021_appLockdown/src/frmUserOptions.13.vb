@@ -24,7 +24,7 @@ Partial Public Class frmUserOptions
             Dim Transaction As libLockdown.Transaction
             Dim Transactions As New libLockdown.TransactionList
 
-            Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.TypeList, libLockdown.FinancialEntity.EntityGroupEnum.Resident, True)
+            Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityGroup, libLockdown.FinancialEntity.EntityGroupEnum.Resident, True)
 
             For Each iEntity In Entities
 
@@ -179,7 +179,7 @@ Partial Public Class frmUserOptions
             ctrl = New ucPictureBox
 
             'Set the image based on current priority
-            Select Case libLockdown.Globals.GlobalSettings.Registry.GetSettingPriorityDB(UserOptions.ControlHash(Control.Name), libLockdown.Globals.GlobalSettings.Database)
+            Select Case libLockdown.Globals.GlobalSettings.Registry.GetSettingPriorityDB(GlobalSettings.UserOptions.ControlHash(Control.Name), libLockdown.Globals.GlobalSettings.Database)
                 Case clDatabase.Registry.Priority.Global
                     ctrl.Image = picPriorityGlobalMaster.Image
                 Case clDatabase.Registry.Priority.Facility
@@ -337,7 +337,7 @@ Partial Public Class frmUserOptions
     Private Sub lblImportPhonePINs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim imp As New libLockdown.clEvviriaPhonePINImport
 
-        imp.FileName = IO.Path.Combine(UserOptions.ImportFolder, "PINs.xls")
+        imp.FileName = IO.Path.Combine(GlobalSettings.UserOptions.ImportFolder, "PINs.xls")
         imp.Import()
 
         MsgBox("PINs imported.")

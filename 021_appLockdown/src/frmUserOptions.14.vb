@@ -165,7 +165,7 @@ Partial Public Class frmUserOptions
         cmbDefaultReleaseType.Items.Clear()
 
         oDefaultReleaseTypeItem = New Infragistics.Win.ValueListItem
-        oDefaultReleaseTypeItem.DataValue = Transaction.ReleaseType.NoDefault
+        oDefaultReleaseTypeItem.DataValue = Transaction.ReleaseType.None
         oDefaultReleaseTypeItem.DisplayText = "No Default"
         cmbDefaultReleaseType.Items.Add(oDefaultReleaseTypeItem)
 

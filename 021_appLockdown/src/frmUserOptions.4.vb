@@ -49,14 +49,14 @@ Partial Public Class frmUserOptions
             If chkImmediatelyPrintOnSiteCommissary.Checked Then
 
                 ' Compare the toggle to make sure it matches with the selected format. 
-                If cmbInventoryReceiptFormat.SelectedItem.DataValue <> InventoryReceiptFormats.InventoryReceiptTypes.Stamper Then
+                If cmbInventoryReceiptFormat.SelectedItem.DataValue <> InventoryReceiptFormats.InventoryReceiptTypes.EpsonDotMatrix Then
 
                     ' Immediate onsite printing accepts only three receipt formats: Stamper,
                     ' Thermal_Generic and Thermal_MWPM. Any other format stops the save. The combo
                     ' is read without a SelectedIndex check, so this assumes an item is selected.
-                    If cmbInventoryReceiptFormat.SelectedItem.DataValue <> InventoryReceiptFormats.InventoryReceiptTypes.Thermal_Generic Then
+                    If cmbInventoryReceiptFormat.SelectedItem.DataValue <> InventoryReceiptFormats.InventoryReceiptTypes.Thermal80MM Then
 
-                        If cmbInventoryReceiptFormat.SelectedItem.DataValue <> InventoryReceiptFormats.InventoryReceiptTypes.Thermal_MWPM Then
+                        If cmbInventoryReceiptFormat.SelectedItem.DataValue <> InventoryReceiptFormats.InventoryReceiptTypes.Mobile55MM Then
 
                             MsgBox("Immediate Onsite Printing does not support this receipt format: " & CType(cmbInventoryReceiptFormat.SelectedItem.DataValue, InventoryReceiptFormats.InventoryReceiptTypes).ToString, MsgBoxStyle.Critical, "Invalid Format")
                             ' This and the checks just below exit before any option is assigned,
@@ -76,7 +76,7 @@ Partial Public Class frmUserOptions
             If chkUseReceiptPrinterImmediateOnsitePrinting.Checked Then
 
                 ' Compare that chkUseReceiptPrinterImmediateOnsitePrinting matches the selected Format. 
-                If cmbInventoryReceiptFormat.SelectedItem.DataValue <> InventoryReceiptFormats.InventoryReceiptTypes.Stamper Then
+                If cmbInventoryReceiptFormat.SelectedItem.DataValue <> InventoryReceiptFormats.InventoryReceiptTypes.EpsonDotMatrix Then
 
                     MsgBox("Print onsite orders to Default Printer does not support this receipt format: " & CType(cmbInventoryReceiptFormat.SelectedItem.DataValue, InventoryReceiptFormats.InventoryReceiptTypes).ToString, MsgBoxStyle.Critical, "Invalid Format")
                     Exit Sub
@@ -468,7 +468,7 @@ Partial Public Class frmUserOptions
             GlobalSettings.UserOptions.ReleaseVerbiageEnabled = chkEnableReleaseVerbiage.Checked
             ' The same verbiage box is stored under one of two options, depending on the active
             ' debit card library. The option not chosen keeps its old text.
-            If GlobalSettings.UserOptions.DebitCardLibrary = FinancialEntity.DebitProviders.CaldenexDebit Then
+            If GlobalSettings.UserOptions.DebitCardLibrary = libDebitCards.ModGeneral.DebitLibrary.Caldenex Then
                 GlobalSettings.UserOptions.CaldenexReleaseVerbiage = txtReleaseVerbiage.Text
             Else
                 GlobalSettings.UserOptions.ReleaseVerbiage = txtReleaseVerbiage.Text

@@ -104,7 +104,7 @@ Partial Public Class frmUserOptions
 
         objListItem = New Infragistics.Win.ValueListItem
         objListItem.DisplayText = "Resident ID Default"
-        objListItem.DataValue = CysaRiaWSInterface.PINExportTypes.ResidentIDDefault
+        objListItem.DataValue = CysaRiaWSInterface.PINExportTypes.ResidentIDAppendPINIfAvailable
         cmbCysariaWSPINExport.Items.Add(objListItem)
 
         objListItem = New Infragistics.Win.ValueListItem
@@ -114,12 +114,12 @@ Partial Public Class frmUserOptions
 
         objListItem = New Infragistics.Win.ValueListItem
         objListItem.DisplayText = "Alt. ID Only"
-        objListItem.DataValue = CysaRiaWSInterface.PINExportTypes.AltIDOnly
+        objListItem.DataValue = CysaRiaWSInterface.PINExportTypes.PhoneOrderIDOnly
         cmbCysariaWSPINExport.Items.Add(objListItem)
 
         objListItem = New Infragistics.Win.ValueListItem
         objListItem.DisplayText = "Alt. ID + PIN"
-        objListItem.DataValue = CysaRiaWSInterface.PINExportTypes.AltIDPlusPIN
+        objListItem.DataValue = CysaRiaWSInterface.PINExportTypes.PhoneOrderIDAndPIN
         cmbCysariaWSPINExport.Items.Add(objListItem)
 
         ' The returned value is used directly as a list position, so the add order above decides

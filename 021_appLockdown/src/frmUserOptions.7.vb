@@ -199,7 +199,7 @@ Partial Public Class frmUserOptions
         rowAdd.DisplayText = "(Default)"
         ' "(Default)" stores strPinMiddleBook, so the saved value for this entry is that enum
         ' member, not an empty value.
-        rowAdd.DataValue = UserOptions.ReceiptNameEnum.strPinMiddleBook
+        rowAdd.DataValue = UserOptions.ReceiptNameEnum.DefaultFormat
         cmbResIDFormat.Items.Add(rowAdd)
         ' The match compares DataValue with the saved setting. The display text plays no part in
         ' it.
@@ -208,14 +208,14 @@ Partial Public Class frmUserOptions
         'format1:
         rowAdd = New ValueListItem
         rowAdd.DisplayText = "123456789 : DOE, JOHN"
-        rowAdd.DataValue = UserOptions.ReceiptNameEnum.strPinFirstBook
+        rowAdd.DataValue = UserOptions.ReceiptNameEnum.FullIDAndName
         cmbResIDFormat.Items.Add(rowAdd)
         If rowAdd.DataValue = GlobalSettings.UserOptions.ReceiptName Then cmbResIDFormat.SelectedIndex = 1
 
         'format2:
         rowAdd = New ValueListItem
         rowAdd.DisplayText = "6789 : DOE, JOHN"
-        rowAdd.DataValue = UserOptions.ReceiptNameEnum.strShortBook
+        rowAdd.DataValue = UserOptions.ReceiptNameEnum.Last4IDAndName
         cmbResIDFormat.Items.Add(rowAdd)
         If rowAdd.DataValue = GlobalSettings.UserOptions.ReceiptName Then cmbResIDFormat.SelectedIndex = 2
 
@@ -229,7 +229,7 @@ Partial Public Class frmUserOptions
         'format4:
         rowAdd = New ValueListItem
         rowAdd.DisplayText = "123456789 : DOE, JOHN (SSN) + ADDR"
-        rowAdd.DataValue = UserOptions.ReceiptNameEnum.strPinFirstBookSSNAddress
+        rowAdd.DataValue = UserOptions.ReceiptNameEnum.FullIDNameSSNAndAddr
         cmbResIDFormat.Items.Add(rowAdd)
         If rowAdd.DataValue = GlobalSettings.UserOptions.ReceiptName Then cmbResIDFormat.SelectedIndex = 4
 
@@ -253,28 +253,28 @@ Partial Public Class frmUserOptions
         rowAdd = New ValueListItem
         rowAdd.DisplayText = "(Default)"
         ' "(Default)" stores stddefault, which is a separate member from the other layouts.
-        rowAdd.DataValue = UserOptions.ResidentSearchFormatEnum.stddefault
+        rowAdd.DataValue = UserOptions.ResidentSearchFormatEnum.DefaultFormat
         cmbResSearchFormat.Items.Add(rowAdd)
         If rowAdd.DataValue = GlobalSettings.UserOptions.ResidentSearchFormat Then cmbResSearchFormat.SelectedIndex = 0
 
         'format1:
         rowAdd = New ValueListItem
         rowAdd.DisplayText = "123456789 : DOE, JOHN"
-        rowAdd.DataValue = UserOptions.ResidentSearchFormatEnum.stdPinFirstName
+        rowAdd.DataValue = UserOptions.ResidentSearchFormatEnum.FullIDAndName
         cmbResSearchFormat.Items.Add(rowAdd)
         If rowAdd.DataValue = GlobalSettings.UserOptions.ResidentSearchFormat Then cmbResSearchFormat.SelectedIndex = 1
 
         'format2:
         rowAdd = New ValueListItem
         rowAdd.DisplayText = "123456789 : DOE, JOHN : 1/1/80"
-        rowAdd.DataValue = UserOptions.ResidentSearchFormatEnum.strdPinFRA
+        rowAdd.DataValue = UserOptions.ResidentSearchFormatEnum.FullIDNameAndBirthDay
         cmbResSearchFormat.Items.Add(rowAdd)
         If rowAdd.DataValue = GlobalSettings.UserOptions.ResidentSearchFormat Then cmbResSearchFormat.SelectedIndex = 2
 
         'format3:
         rowAdd = New ValueListItem
         rowAdd.DisplayText = "DOE, JOHN : BookingID"
-        rowAdd.DataValue = UserOptions.ResidentSearchFormatEnum.strNameAlias
+        rowAdd.DataValue = UserOptions.ResidentSearchFormatEnum.BookingIDAndName
         cmbResSearchFormat.Items.Add(rowAdd)
         If rowAdd.DataValue = GlobalSettings.UserOptions.ResidentSearchFormat Then cmbResSearchFormat.SelectedIndex = 3
 
@@ -296,32 +296,32 @@ Partial Public Class frmUserOptions
         ' Load items to object:
         rowAdd = New ValueListItem
         rowAdd.DisplayText = "5.5 Inch Tractor"
-        rowAdd.DataValue = UserOptions.ReceiptPrintEnum.stdLaserTractor
+        rowAdd.DataValue = UserOptions.ReceiptPrintEnum.Tractor1Part
         cmbReceiptPrintFormat.Items.Add(rowAdd)
         If rowAdd.DataValue = GlobalSettings.UserOptions.ReceiptPrintFormat Then cmbReceiptPrintFormat.SelectedIndex = 0
 
 
         rowAdd = New ValueListItem
         rowAdd.DisplayText = "1 Part Laser"
-        rowAdd.DataValue = UserOptions.ReceiptPrintEnum.std1PartLaser
+        rowAdd.DataValue = UserOptions.ReceiptPrintEnum.Laser1Part
         cmbReceiptPrintFormat.Items.Add(rowAdd)
         If rowAdd.DataValue = GlobalSettings.UserOptions.ReceiptPrintFormat Then cmbReceiptPrintFormat.SelectedIndex = 1
 
         rowAdd = New ValueListItem
         rowAdd.DisplayText = "3 Part Laser"
-        rowAdd.DataValue = UserOptions.ReceiptPrintEnum.std3PartLaser
+        rowAdd.DataValue = UserOptions.ReceiptPrintEnum.Laser3Part
         cmbReceiptPrintFormat.Items.Add(rowAdd)
         If rowAdd.DataValue = GlobalSettings.UserOptions.ReceiptPrintFormat Then cmbReceiptPrintFormat.SelectedIndex = 2
 
         rowAdd = New ValueListItem
         rowAdd.DisplayText = "Thermal 80MM"
-        rowAdd.DataValue = UserOptions.ReceiptPrintEnum.stdThermalDotMatrix
+        rowAdd.DataValue = UserOptions.ReceiptPrintEnum.Thermal80MM
         cmbReceiptPrintFormat.Items.Add(rowAdd)
         If rowAdd.DataValue = GlobalSettings.UserOptions.ReceiptPrintFormat Then cmbReceiptPrintFormat.SelectedIndex = 3
 
         rowAdd = New ValueListItem
         rowAdd.DisplayText = "Mobile 55MM"
-        rowAdd.DataValue = UserOptions.ReceiptPrintEnum.stdMobileDotMatrix
+        rowAdd.DataValue = UserOptions.ReceiptPrintEnum.Mobile55MPrinter
         cmbReceiptPrintFormat.Items.Add(rowAdd)
         If rowAdd.DataValue = GlobalSettings.UserOptions.ReceiptPrintFormat Then cmbReceiptPrintFormat.SelectedIndex = 4
 

@@ -20,7 +20,7 @@ Partial Public Class frmUserOptions
 
         '' add choices to list
         Dim vli As New ValueListItem
-        vli.DataValue = InventoryReceiptFormats.InventoryReceiptTypes.ItemCost
+        vli.DataValue = InventoryReceiptFormats.InventoryReceiptTypes.DefaultType
         vli.DisplayText = InventoryReceiptFormats.DisplayName(CType(vli.DataValue, InventoryReceiptFormats.InventoryReceiptTypes))
         cmbInventoryReceiptFormat.Items.Add(vli)
         ' Each SelectedIndex is the item's position in the add order. Inserting or reordering a
@@ -29,37 +29,37 @@ Partial Public Class frmUserOptions
         If vli.DataValue = Globals.GlobalSettings.UserOptions.INVResidentReceiptFormat Then cmbInventoryReceiptFormat.SelectedIndex = 0
 
         vli = New ValueListItem
-        vli.DataValue = InventoryReceiptFormats.InventoryReceiptTypes.AmountOnly
+        vli.DataValue = InventoryReceiptFormats.InventoryReceiptTypes.StandardTractor
         vli.DisplayText = InventoryReceiptFormats.DisplayName(CType(vli.DataValue, InventoryReceiptFormats.InventoryReceiptTypes))
         cmbInventoryReceiptFormat.Items.Add(vli)
         If vli.DataValue = Globals.GlobalSettings.UserOptions.INVResidentReceiptFormat Then cmbInventoryReceiptFormat.SelectedIndex = 1
 
         vli = New ValueListItem
-        vli.DataValue = InventoryReceiptFormats.InventoryReceiptTypes.AmountOnlyDetailed
+        vli.DataValue = InventoryReceiptFormats.InventoryReceiptTypes.EasyPickTractor
         vli.DisplayText = InventoryReceiptFormats.DisplayName(CType(vli.DataValue, InventoryReceiptFormats.InventoryReceiptTypes))
         cmbInventoryReceiptFormat.Items.Add(vli)
         If vli.DataValue = Globals.GlobalSettings.UserOptions.INVResidentReceiptFormat Then cmbInventoryReceiptFormat.SelectedIndex = 2
 
         vli = New ValueListItem
-        vli.DataValue = InventoryReceiptFormats.InventoryReceiptTypes.TransactionDetails
+        vli.DataValue = InventoryReceiptFormats.InventoryReceiptTypes.ExtendedLaser
         vli.DisplayText = InventoryReceiptFormats.DisplayName(CType(vli.DataValue, InventoryReceiptFormats.InventoryReceiptTypes))
         cmbInventoryReceiptFormat.Items.Add(vli)
         If vli.DataValue = Globals.GlobalSettings.UserOptions.INVResidentReceiptFormat Then cmbInventoryReceiptFormat.SelectedIndex = 3
 
         vli = New ValueListItem
-        vli.DataValue = InventoryReceiptFormats.InventoryReceiptTypes.Detailed
+        vli.DataValue = InventoryReceiptFormats.InventoryReceiptTypes.ContinuousLetter
         vli.DisplayText = InventoryReceiptFormats.DisplayName(CType(vli.DataValue, InventoryReceiptFormats.InventoryReceiptTypes))
         cmbInventoryReceiptFormat.Items.Add(vli)
         If vli.DataValue = Globals.GlobalSettings.UserOptions.INVResidentReceiptFormat Then cmbInventoryReceiptFormat.SelectedIndex = 4
 
         vli = New ValueListItem
-        vli.DataValue = InventoryReceiptFormats.InventoryReceiptTypes.DetailedCSV
+        vli.DataValue = InventoryReceiptFormats.InventoryReceiptTypes.Thermal80MM
         vli.DisplayText = InventoryReceiptFormats.DisplayName(CType(vli.DataValue, InventoryReceiptFormats.InventoryReceiptTypes))
         cmbInventoryReceiptFormat.Items.Add(vli)
         If vli.DataValue = Globals.GlobalSettings.UserOptions.INVResidentReceiptFormat Then cmbInventoryReceiptFormat.SelectedIndex = 5
 
         vli = New ValueListItem
-        vli.DataValue = InventoryReceiptFormats.InventoryReceiptTypes.DetailedREC
+        vli.DataValue = InventoryReceiptFormats.InventoryReceiptTypes.Mobile55MM
         vli.DisplayText = InventoryReceiptFormats.DisplayName(CType(vli.DataValue, InventoryReceiptFormats.InventoryReceiptTypes))
         cmbInventoryReceiptFormat.Items.Add(vli)
         If vli.DataValue = Globals.GlobalSettings.UserOptions.INVResidentReceiptFormat Then cmbInventoryReceiptFormat.SelectedIndex = 6

@@ -163,7 +163,7 @@ Partial Public Class frmUserOptions
         End If
         ' Cleared first so this public method can be called again without duplicating entries.
         Me.cmbCashDisbursementDrawer.Items.Clear()
-        oCashDrawers.DBFind(CashDrawerList.DBFindEnum.ActiveAndIncludeHardwareDevice, 0, True)
+        oCashDrawers.DBFind(CashDrawerList.DBFindEnum.AllActive, 0, True)
         ' Sorts by name before the loop, so the running index i follows the alphabetical order the
         ' items are added in.
         oCashDrawers.ActivateFilter("", "Name ASC", System.Data.DataViewRowState.CurrentRows)
@@ -248,7 +248,7 @@ Partial Public Class frmUserOptions
     ''' first at index 0.
     ''' </summary>
     Private Sub LoadPropertyGroups()
-        _PropertyGroups.DBFind(PropertyGroupList.DBFindEnum.AllInstitutional, 0)
+        _PropertyGroups.DBFind(PropertyGroupList.DBFindEnum.AllActiveFacilityProvided, 0)
 
         cmbCCStorageGroup.Items.Add(0, "None")
         For Each oPropertyGroup As PropertyGroup In _PropertyGroups

@@ -42,7 +42,7 @@ Partial Public Class frmUserOptions
     End Function
 
     Private Function FundItems() As List(Of KeyValuePair(Of Object, String))
-        Return EntityItems(FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Fund, "IsActive = 1 and IsBondFund=0")
+        Return EntityItems(FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.SiteFund, "IsActive = 1 and IsBondFund=0")
     End Function
 
     Private Sub DisplayFunds()
@@ -109,13 +109,13 @@ Partial Public Class frmUserOptions
     End Sub
 
     Private Sub DisplayCustomers()
-        FillList(cmbOnsiteCustomer, oOptions.OnsiteCustomerID(cmbOnsiteCustomer.Name), True, EntityItems(FinancialEntityList.DBFindEnum.AnyEntity_ByType, FinancialEntity.EntityGroupEnum.Customer))
+        FillList(cmbOnsiteCustomer, oOptions.OnsiteCustomerID(cmbOnsiteCustomer.Name), True, EntityItems(FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Customer))
     End Sub
 
     Private Sub DisplayBankAccounts()
         Dim list As New BankAccountList
         Dim items As New List(Of KeyValuePair(Of Object, String))
-        list.DBFind(BankAccountList.DBFindEnum.Configuration, "0", True)
+        list.DBFind(BankAccountList.DBFindEnum.All, "0", True)
         list.ActivateFilter("", "BankAccountName ASC", DataViewRowState.CurrentRows)
         For Each account As BankAccount In list
             items.Add(New KeyValuePair(Of Object, String)(account.BankAccountID, account.AccountName))

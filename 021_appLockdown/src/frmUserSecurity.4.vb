@@ -11,7 +11,7 @@ Partial Public Class frmUserSecurity
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
-        _UserGroups.DBFind(UserList.DBFindEnum.DBFindByLawEnforcement, 0)
+        _UserGroups.DBFind(UserList.DBFindEnum.AllGroups, 0)
         ' No row filter and only current rows, sorted by Username, so the group checklist lists
         ' the groups alphabetically.
         _UserGroups.ActivateFilter("", "Username ASC", DataViewRowState.CurrentRows)
@@ -135,7 +135,7 @@ Partial Public Class frmUserSecurity
 
         'Setting User Token Flgs
         _User.SetSecurity(User.UserAccessFlag.IsAdmin, chkAdmin.Checked)
-        _User.SetSecurity(User.UserAccessFlag.ListProgramOptions, chkProgramOptions.Checked)
+        _User.SetSecurity(User.UserAccessFlag.IsManager, chkProgramOptions.Checked)
 
         _User.SetSecurity(User.UserAccessFlag.CashDisburse, chkCashDisburse.Checked)
         _User.SetSecurity(User.UserAccessFlag.CashDrawerEdit, chkCashDrawer.Checked)

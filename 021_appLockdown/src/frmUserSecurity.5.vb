@@ -24,7 +24,7 @@ Private Sub DisplayUserSecurity()
     ' depends on another.
     With _User
         chkAdmin.Checked = .IsPersonalAllowed(User.UserAccessFlag.IsAdmin)
-        chkProgramOptions.Checked = .IsPersonalAllowed(User.UserAccessFlag.ProgramOptions)
+        chkProgramOptions.Checked = .IsPersonalAllowed(User.UserAccessFlag.IsManager)
 
         chkCashDisburse.Checked = .IsPersonalAllowed(User.UserAccessFlag.CashDisburse)
         chkCashDrawer.Checked = .IsPersonalAllowed(User.UserAccessFlag.CashDrawerEdit)

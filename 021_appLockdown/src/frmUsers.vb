@@ -25,9 +25,9 @@ Public Class frmUsers
             ' internal users. By default only internal users are listed.
             If _ShowAllUsers Then
                 If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.IsAdmin) Then
-                    dbstring = UserList.DBFindEnum.AllInternalAndAdminUsers
+                    dbstring = UserList.DBFindEnum.AllPlusInternal
                 Else
-                    dbstring = UserList.DBFindEnum.AllExternalandInternalUsers
+                    dbstring = UserList.DBFindEnum.AllPlusInternal
                 End If
             Else
                 dbstring = UserList.DBFindEnum.InternalUsers
@@ -118,7 +118,7 @@ Public Class frmUsers
                 txtUserBarcode.Text = _CurrentUser.UserIDString
 
                 ' handle force password reset
-                If _CurrentUser.AccountType = User.AccountTypeEnum.SERVICE OrElse _CurrentUser.IsInternal OrElse _CurrentUser.Web2FA Then
+                If _CurrentUser.AccountType = User.AccountTypeEnum.TFAdmin OrElse _CurrentUser.IsInternal OrElse _CurrentUser.Web2FA Then
                     chkForcePasswordReset.Checked = False
                     chkForcePasswordReset.Enabled = False
                 Else
@@ -157,7 +157,7 @@ Public Class frmUsers
                 txtUserBarcode.Enabled = Not _CurrentUser.IsInternal
 
                 'SET USER BARCODE VISIBILITY
-                If Globals.GlobalSettings.UserOptions.EnableOnsiteInventory AndAlso _CurrentUser.IsAllowed(User.UserAccessFlag.InventoryOnShelfLookup) AndAlso Not chkGroupTemplate.Checked Then
+                If Globals.GlobalSettings.UserOptions.EnableOnsiteInventory AndAlso _CurrentUser.IsAllowed(User.UserAccessFlag.PickerTracking) AndAlso Not chkGroupTemplate.Checked Then
                     lblUserBarcode.Visible = True
                     txtUserBarcode.Visible = True
                 Else
@@ -318,7 +318,7 @@ Public Class frmUsers
                 'IF THIS USER ISN"T ADMIN THEN MAKE SURE THERE"S ANOTHER ADMIN IN THE SYSTEM IF WE ARE ADDING A NEW ADMIN USER HERE...
 
                 If Not _CurrentUser.IsAllowed(User.UserAccessFlag.IsAdmin) Then
-                    duptrip.DBFind(UserList.DBFindEnum.ByAllowedUserAccessFlag, User.UserAccessFlag.IsAdmin)
+                    duptrip.DBFind(UserList.DBFindEnum.AllUsers, User.UserAccessFlag.IsAdmin)
 
                     For Each TestUser As User In duptrip
                         If TestUser.IsAllowed(User.UserAccessFlag.IsAdmin) And TestUser.UserID <> _CurrentUser.UserID Then
@@ -376,8 +376,9 @@ Public Class frmUsers
                             Next
 
                         Else
-                            Dim askgroup As User = New User
-                            askgroup.DBFind(fac.AllowedUserID)
+                            Dim askgroups As New UserList
+                            askgroups.DBFind(UserList.DBFindEnum.ByUserID, fac.AllowedUserID)
+                            Dim askgroup As User = askgroups.Find(CInt(fac.AllowedUserID))
 
                             If _CurrentUser.UserName = askgroup.UserName Then RightToUseFacility = True
 
@@ -524,7 +525,7 @@ Public Class frmUsers
     Private Sub LoadFacilities()
         Dim lstItem As ValueListItem
 
-        _Facilities.DBFind(FacilityList.DBFindEnum.ByAllAccess, 0)
+        _Facilities.DBFind(FacilityList.DBFindEnum.All, 0)
 
         For Each f As Facility In _Facilities
             lstItem = New ValueListItem
@@ -617,7 +618,7 @@ Public Class frmUsers
         cmbCashDrawers.Items.Clear()
 
         ' Only drawers eligible for POS use are listed, sorted by name.
-        cashdrawers.DBFind(CashDrawerList.DBFindEnum.ByEligibleForUseinPOS, "0")
+        cashdrawers.DBFind(CashDrawerList.DBFindEnum.AllActive, "0")
         cashdrawers.ActivateFilter(, "Name ASC")
         For Each d As CashDrawer In cashdrawers
 

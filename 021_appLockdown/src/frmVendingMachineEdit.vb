@@ -65,7 +65,7 @@ Public Class frmVendingMachineEdit
         Dim arrPricelist As New PriceListList
         Dim iCT As Integer
 
-        arrPricelist.DBFind(PriceListList.DBFindEnum.IsActive, 0)
+        arrPricelist.DBFind(PriceListList.DBFindEnum.All, 0)
         arrPricelist.ActivateFilter(String.Empty, "Name ASC", DataViewRowState.CurrentRows)
 
         cmbPricelist.Items.Clear()
@@ -87,7 +87,7 @@ Public Class frmVendingMachineEdit
         Dim iVendingID As Integer = -1
         Dim iCT As Integer
 
-        arrLocations.DBFind(True, VendingLocationList.DBFindEnum.Customer, Nothing)
+        arrLocations.DBFind(True, VendingLocationList.DBFindEnum.All, Nothing)
 
         If Not IsNothing(VMachine) Then iVendingID = VMachine.VendingLocationID
 

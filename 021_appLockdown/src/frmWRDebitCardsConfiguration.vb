@@ -205,7 +205,7 @@ Public Class frmWRDebitCardsConfiguration
         Dim i As Integer = 1
         Dim CurrentIBFFund As Integer = GlobalSettings.UserOptions.WRDebitCardIBFFund(cmbIBFFund.Name)
         Dim CurrentBillingFund As Integer = GlobalSettings.UserOptions.WRDebitCardBillingFund(cmbFeeCollectionFund.Name)
-        Funds.DBFind(True, FinancialEntityList.DBFindEnum.AllFromGroupByType, FinancialEntity.EntityGroupEnum.Fund, FinancialEntity.FundSubGroups.None)
+        Funds.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroupAndSubGroup, FinancialEntity.EntityGroupEnum.SiteFund, FinancialEntity.FundSubGroups.None)
 
         cmbFeeCollectionFund.Items.Add(0, "<None>")
         cmbIBFFund.Items.Add(0, "<None>")
@@ -238,7 +238,7 @@ Public Class frmWRDebitCardsConfiguration
         cmbWRDebitCardFund.Items.Clear()
         cmbWRDebitCardFund.Items.Add(0, "<None>")
 
-        Funds.DBFind(True, FinancialEntityList.DBFindEnum.AllFromGroupByType, FinancialEntity.EntityGroupEnum.Fund, FinancialEntity.FundSubGroups.ExcludeServiceFund)
+        Funds.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroupAndSubGroup, FinancialEntity.EntityGroupEnum.SiteFund, FinancialEntity.FundSubGroups.None)
         Funds.ActivateFilter("IsActive = 1 and IsBondFund=0", "Name ASC", System.Data.DataViewRowState.CurrentRows)
 
         For Each Fund In Funds
@@ -266,7 +266,7 @@ Public Class frmWRDebitCardsConfiguration
         Dim DGG As Integer = GlobalSettings.UserOptions.WorkReleaseDebitCardPropertyGroupID(cmbWRCPropertyGroup.Name)
         Dim DDC As Integer = GlobalSettings.UserOptions.WorkReleaseDirectDepositCardPropertyGroupID(cmbDDCPropertyGroup.Name)
 
-        Groups.DBFind(PropertyGroupList.DBFindEnum.AllIgnoreTorpDefaults, "")
+        Groups.DBFind(PropertyGroupList.DBFindEnum.All, "")
 
         Me.cmbDDCPropertyGroup.Items.Add(0, "<None>")
         Me.cmbDDCPropertyGroup.SelectedIndex = 0

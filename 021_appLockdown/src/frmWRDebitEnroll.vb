@@ -61,8 +61,8 @@ Public Class frmWRDebitEnroll
     Private Sub frmWRDebitEnroll_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Both resident and financial contacts are loaded, so the combo lists both types.
-        _ResidentContacts.DBFind(ContactList.DBFindEnum.ByEntityID, Resident.EntityID, Contact.ContactType.Resident)
-        _ResidentContacts.DBFind(False, ContactList.DBFindEnum.ByEntityID, Resident.EntityID, Contact.ContactType.Financial)
+        _ResidentContacts.DBFind(ContactList.DBFindEnum.ByEntityID, Resident.EntityID, Contact.ContactType.Primary)
+        _ResidentContacts.DBFind(False, ContactList.DBFindEnum.ByEntityID, Resident.EntityID, Contact.ContactType.DisbursementContact)
 
         LoadResidentContactsCombo()
 
@@ -93,8 +93,8 @@ Public Class frmWRDebitEnroll
         msg = objForm.ShowDialog(Me)
 
         If msg = DialogResult.OK Then
-            _ResidentContacts.DBFind(ContactList.DBFindEnum.ByEntityID, Resident.EntityID, Contact.ContactType.Resident)
-            _ResidentContacts.DBFind(False, ContactList.DBFindEnum.ByEntityID, Resident.EntityID, Contact.ContactType.Financial)
+            _ResidentContacts.DBFind(ContactList.DBFindEnum.ByEntityID, Resident.EntityID, Contact.ContactType.Primary)
+            _ResidentContacts.DBFind(False, ContactList.DBFindEnum.ByEntityID, Resident.EntityID, Contact.ContactType.DisbursementContact)
 
             _ResidentContact = _ResidentContacts.Find(ContactID)
             LoadResidentContactsCombo(_ResidentContact.ContactID)
@@ -128,8 +128,8 @@ Public Class frmWRDebitEnroll
         msg = objForm.ShowDialog(Me)
 
         If msg = DialogResult.OK Then
-            _ResidentContacts.DBFind(ContactList.DBFindEnum.ByEntityID, Resident.EntityID, Contact.ContactType.Resident)
-            _ResidentContacts.DBFind(False, ContactList.DBFindEnum.ByEntityID, Resident.EntityID, Contact.ContactType.Financial)
+            _ResidentContacts.DBFind(ContactList.DBFindEnum.ByEntityID, Resident.EntityID, Contact.ContactType.Primary)
+            _ResidentContacts.DBFind(False, ContactList.DBFindEnum.ByEntityID, Resident.EntityID, Contact.ContactType.DisbursementContact)
 
             _ResidentContacts.ActivateFilter("", "ContactID DESC", DataViewRowState.CurrentRows)
 

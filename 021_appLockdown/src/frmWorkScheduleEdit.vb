@@ -88,7 +88,7 @@ Public Class frmWorkScheduleEdit
             tmOut.Text = _WorkRelease.DateOut.ToString(TimeFormat)
             dtEndDate.Text = _WorkRelease.DateIn.ToShortDateString
             Dim EmployerList As New FinancialEntityList
-            EmployerList.DBFind(True, FinancialEntityList.DBFindEnum.dbfindPrimaryID, _WorkRelease.EmployerEntityID)
+            EmployerList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _WorkRelease.EmployerEntityID)
             If EmployerList.Count > 0 Then
                 UcAccountFind2.FindEmployer(EmployerList.Item(0).Name, True, True)
                 UcAccountFind2.TabIndex = 110
@@ -102,7 +102,7 @@ Public Class frmWorkScheduleEdit
                 Dim EmployerList As New FinancialEntityList
                 ' The resident's last entry prefills the employer and times for a new range.
                 Dim ParsedRelease As WorkSignouts = ISTList.Item(ISTList.Count - 1)
-                EmployerList.DBFind(True, FinancialEntityList.DBFindEnum.dbfindPrimaryID, ParsedRelease.EmployerEntityID)
+                EmployerList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, ParsedRelease.EmployerEntityID)
                 If EmployerList.Count > 0 Then
                     UcAccountFind2.FindEmployer(EmployerList.Item(0).Name, True, True)
                     UcAccountFind2.TabIndex = 110
@@ -223,7 +223,7 @@ Public Class frmWorkScheduleEdit
 
         ' Inactive customer accounts are refused and the picker is cleared when this setting is
         ' on.
-        If Globals.GlobalSettings.UserOptions.DisableTransactionsOnClosedResidents AndAlso Not Entity.IsActive AndAlso Entity.EntityGroup = FinancialEntity.EntityGroupEnum.bdmCustomer Then
+        If Globals.GlobalSettings.UserOptions.DisableTransactionsOnClosedResidents AndAlso Not Entity.IsActive AndAlso Entity.EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then
             MsgBox("The resident " & Entity.DisplayNameID & " is currently inactive.  You must reopen them to continue.")
             UcAccountFind2.Clear()
             UcAccountFind2.Focus()

@@ -407,7 +407,7 @@ Partial Public Class frmAdminOptions
                 If GetPasswordWithDefaultPrompt() = "5020" Then
                     Dim import As ResidentIO
                     import = New ResidentIO
-                    import.ImportType = ResidentIO.ImportTypes.ResidentEntityID
+                    import.ImportType = ResidentIO.ImportTypes.UseEntityID
                     import.FileName = IO.Path.Combine(GlobalSettings.StationConfig.SharedFolder, "resident.txt")
                     ProgressBarWait(import, "Importing Residents")
                     import.Import()
@@ -443,7 +443,7 @@ Partial Public Class frmAdminOptions
         Dim item As ValueListItem
         Dim iIndex As Integer
 
-        cmbHDOCOrderExportFileType.Clear()
+        cmbELVODEXOrderExportFileType.Clear()
 
         myNames = [Enum].GetNames(GetType(TelmerioOrderDetailExport.TelmerioOrderExportFileType))
         myValues = [Enum].GetValues(GetType(TelmerioOrderDetailExport.TelmerioOrderExportFileType))
@@ -454,11 +454,11 @@ Partial Public Class frmAdminOptions
             item = New ValueListItem
             item.DataValue = myValues(iIndex)
             item.DisplayText = strType
-            cmbHDOCOrderExportFileType.Items.Add(item)
-            If lValue = myValues(iIndex) Then cmbHDOCOrderExportFileType.SelectedIndex = iIndex
+            cmbELVODEXOrderExportFileType.Items.Add(item)
+            If lValue = myValues(iIndex) Then cmbELVODEXOrderExportFileType.SelectedIndex = iIndex
             iIndex = iIndex + 1
         Next
-        _tempLoadObject = GlobalSettings.UserOptions.TelmerioOrderExportFileType(cmbHDOCOrderExportFileType.Name)
+        _tempLoadObject = GlobalSettings.UserOptions.TelmerioOrderExportFileType(cmbELVODEXOrderExportFileType.Name)
     End Sub
 
     Private Sub cmdSMARTPodKioskCatalogFolder_Click(sender As Object, e As EventArgs) Handles cmdSMARTPodKioskCatalogFolder.Click

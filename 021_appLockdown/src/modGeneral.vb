@@ -716,7 +716,7 @@ Module modGeneral
                 ' The user option chooses between a file log in LogEventFolder and the Windows
                 ' Application event log. An entry never goes to both.
                 If GlobalSettings.UserOptions.LogEventsInsteadOfEventViewer = True Then
-                    Dim log As New DiagnosticLog(DiagnosticLog.Source.Windows, False)
+                    Dim log As New DiagnosticLog(DiagnosticLog.Source.Lockdown, False)
                     log.LogFolder = GlobalSettings.UserOptions.LogEventFolder
                     log.WriteEntry(Message)
                 Else
@@ -1066,7 +1066,7 @@ Module modGeneral
     Public Sub LoadTagsCombo(cmbTags As Infragistics.Win.UltraWinEditors.UltraComboEditor, SelectedID As Integer)
 
         Dim Tags As TagList = New TagList()
-        Tags.DBFind(TagList.DBFindEnum.FindAllOrderByName, 0)
+        Tags.DBFind(TagList.DBFindEnum.All, 0)
         cmbTags.Items.Clear()
 
         Dim vli As Infragistics.Win.ValueListItem
@@ -1371,7 +1371,7 @@ Module modGeneral
         Dim HasBankAccount As Boolean = False
         Dim BankAccounts As New BankAccountList
 
-        BankAccounts.DBFind(BankAccountList.DBFindEnum.FindAllActive, 0)
+        BankAccounts.DBFind(BankAccountList.DBFindEnum.All, 0)
 
         ' True when a trust fund account is set, or any bank account is active.
         If GlobalSettings.BankAccountTrustFund IsNot Nothing OrElse BankAccounts.Count > 0 Then HasBankAccount = True
@@ -1591,7 +1591,7 @@ Module modGeneral
             InventoryProducts = InventoryLocation.GetInventoryProducts()
 
             AllResidents = New FinancialEntityList
-            AllResidents.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroupAndSubGroup, FinancialEntity.EntityGroupEnum.Resident, FinancialEntity.ResidentSubGroups.All, 0)
+            AllResidents.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroupAndSubGroup, FinancialEntity.EntityGroupEnum.Resident, FinancialEntity.ResidentSubGroups.None, 0)
 
             GeneratedResidents = New FinancialEntityList
             IDList = New System.Text.StringBuilder
@@ -2095,5 +2095,21 @@ Module modGeneral
     End Function
 
 #End Region
+
+    ''' <summary>
+    ''' Shows the wait cursor from its creation until RestoreCursor puts back the cursor it found.
+    ''' </summary>
+    Public Class clsWaitCursor
+        Private _OldCursor As Cursor
+
+        Public Sub New()
+            _OldCursor = Cursor.Current
+            Cursor.Current = Cursors.WaitCursor
+        End Sub
+
+        Public Sub RestoreCursor()
+            Cursor.Current = _OldCursor
+        End Sub
+    End Class
 
 End Module

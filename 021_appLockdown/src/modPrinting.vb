@@ -103,12 +103,12 @@ Public Module modPrinting
         Transactions.DBFind(True, TransactionList.DBFindEnum.CurrentAndChildTransactions, TransactionID)
         If Transactions.Count = 0 Then Exit Sub
         Dim Residents As New FinancialEntityList
-        Residents.DBFind(True, FinancialEntityList.DBFindEnum.eEntityID, Transactions(0).PrimaryEntityID)
+        Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Transactions(0).PrimaryEntityID)
 
         Dim Report As Object
         Select Case GlobalSettings.UserOptions.ReceiptPrintFormat
-            Case UserOptions.ReceiptPrintEnum.Thermal80MM : Report = New rptTransReceiptThermal
-            Case UserOptions.ReceiptPrintEnum.Mobile55MPrinter : Report = New rptTransReceipt55MM
+            Case libLockdown.UserOptions.ReceiptPrintEnum.Thermal80MM : Report = New rptTransReceiptThermal
+            Case libLockdown.UserOptions.ReceiptPrintEnum.Mobile55MPrinter : Report = New rptTransReceipt55MM
             Case Else : Report = New rptTransReceipt
         End Select
         Report.Transactions = Transactions
@@ -127,7 +127,7 @@ Public Module modPrinting
         Transactions.DBFind(True, TransactionList.DBFindEnum.TransactionByID, TransactionID)
         If Transactions.Count = 0 Then Exit Sub
         Dim Residents As New FinancialEntityList
-        Residents.DBFind(True, FinancialEntityList.DBFindEnum.eEntityID, Transactions(0).PrimaryEntityID)
+        Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Transactions(0).PrimaryEntityID)
 
         Dim Report As New rptCheckPrint
         Report.Residents = Residents

@@ -474,6 +474,7 @@ Partial Module modReports
         Bonds.DBFind(True, TransactionList.DBFindEnum.BondsPaidByAgencyID, AgencyID, 0, StartDate, EndDate, -1, -1, Nothing)
         Dim Report As New rptBondPaymentDetails With {.AgencyID = AgencyID, .ShowDetails = ShowDetails, .StartDate = StartDate, .EndDate = EndDate}
         Report.BondTransactions = Bonds
+        LoadBondPaymentSources(Report)
         ShowTitled(Destination, Report, "Bond Payment Details", TransactionSubtitle(StartDate, EndDate))
     End Sub
 

@@ -14,7 +14,7 @@ Partial Module modReports
         Dim entities As libLockdown.FinancialEntityList = New libLockdown.FinancialEntityList
         ' The product is looked up by its order code. If none matches, the user is told and no
         ' report is shown.
-        Dim lProduct As Product = GlobalSettings.SiteProducts.Find(ProductList.FindEnum.ProductCode, OrderCode)
+        Dim lProduct As Product = GlobalSettings.SiteProducts.Find(ProductList.FindEnum.ByOrderCode, OrderCode)
         If lProduct Is Nothing Then
             MsgBox("Product not found.")
             Exit Sub
@@ -22,8 +22,8 @@ Partial Module modReports
 
         ' Sales rows are limited to the date range and the given bank accounts. The resident list
         ' is everyone with current orders of this product, whatever the dates.
-        details.DBFind(True, InvoiceDetailList.DBFindEnum.SearchByProductWithInvoice, lProduct.ProductID, 0L, dtStart, dtEnd, BankAccounts)
-        entities.DBFind(True, FinancialEntityList.DBFindEnum.HasProductsOrderedCurrent, lProduct.ProductID)
+        details.DBFind(True, InvoiceDetailList.DBFindEnum.ByProductIDPurchase, lProduct.ProductID, 0L, dtStart, dtEnd, BankAccounts)
+        entities.DBFind(True, FinancialEntityList.DBFindEnum.WithOrdersOfProductID, lProduct.ProductID)
 
         Dim sf As New rptItemSales
         sf.InvoiceDetails = details
@@ -43,7 +43,7 @@ Partial Module modReports
         ' This makes one database query per GUID reference, so the cost grows with the number of
         ' withdrawals.
         For i As Integer = 0 To sGuids.Length - 1
-            kioskTransactions.DBFind(False, KioskTransactionList.DBFindEnum.ByGUIDReference, sGuids(i))
+            kioskTransactions.DBFind(False, KioskTransactionList.DBFindEnum.ByGUID, sGuids(i))
         Next
         Dim f As New rptCashDrawer
         f.KioskTransactions = kioskTransactions
@@ -54,13 +54,13 @@ Partial Module modReports
     End Sub
     Sub RunProductOrderReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Entity As FinancialEntity, ByVal dtStart As Date, ByVal dtEnd As Date)
         Dim details As libLockdown.InvoiceDetailList = New libLockdown.InvoiceDetailList
-        details.DBFind(True, InvoiceDetailList.DBFindEnum.SearchByEntity, Entity.EntityID, 0L, dtStart, dtEnd)
+        details.DBFind(True, InvoiceDetailList.DBFindEnum.ByOrderingEntity, Entity.EntityID, 0L, dtStart, dtEnd)
         ' Site products are reloaded before the report is built.
         GlobalSettings.LoadSiteProducts()
 
         Dim gen As New rptINVProducts
         Dim prods As ProductList = New ProductList
-        prods.DBFind(True, ProductList.DBFindEnum.CurrentProducts, 0)
+        prods.DBFind(True, ProductList.DBFindEnum.AllActiveProducts, 0)
         gen.Products = prods
         gen.InvoiceDetails = details
         gen.Title = "Product Orders"
@@ -75,8 +75,8 @@ Partial Module modReports
 
         Dim sb As New Text.StringBuilder
         ' Manual assignments are listed only when their restriction is active today.
-        AllRestrictions.dbfind(RestrictionList.DBFindEnum.AllRestrictions, 0)
-        AllRestrictionAssignments.DBFind(RestrictionAssignmentList.DBFindEnum.FindForEntity, Entity.EntityID)
+        AllRestrictions.dbfind(RestrictionList.DBFindEnum.All, 0)
+        AllRestrictionAssignments.DBFind(RestrictionAssignmentList.DBFindEnum.ByEntityAll, Entity.EntityID)
         For Each ra As RestrictionAssignment In AllRestrictionAssignments
             Dim r As Restriction = AllRestrictions.Find(ra.RestrictionID)
             If r.IsActiveToday Then
@@ -88,7 +88,7 @@ Partial Module modReports
             End If
         Next
 
-        AllRestrictionRules.DBFind(RestrictionRuleList.DBFindEnum.AllRestrictionRules, 0)
+        AllRestrictionRules.DBFind(RestrictionRuleList.DBFindEnum.All, 0)
         ' Rule matches are listed only when the restriction is both active today and set to
         ' auto-assign.
         For Each rr As RestrictionRule In AllRestrictionRules
@@ -111,7 +111,7 @@ Partial Module modReports
 
     Sub RunAllDebtReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Entity As FinancialEntity, ByVal dtStart As Date, ByVal dtEnd As Date, Optional ByVal SaleEntityID As Integer = 0)
         Dim transactions As TransactionList = New TransactionList
-        transactions.DBFind(TransactionList.DBFindEnum.DebtsForResident, Entity.EntityID, 0L, dtStart, dtEnd)
+        transactions.DBFind(TransactionList.DBFindEnum.ActiveBillsByEntity, Entity.EntityID, 0L, dtStart, dtEnd)
         ' Keeps only non-voided type 4000 rows where this entity is the primary entity.
         transactions.ActivateFilter("PrimaryEntityID = " & Entity.EntityID & " AND TransactionType = " & CLng(4000).ToString & " AND IsVoided = 0", "", DataViewRowState.CurrentRows)
         Dim f As New rptResDebt
@@ -140,10 +140,10 @@ Partial Module modReports
         Dim ajObjs_Temp As JobAssignmentsList = New JobAssignmentsList
         Dim residents_Temp As FinancialEntityList = New FinancialEntityList
         Dim plist_Temp As PayrollDetailList = New PayrollDetailList
-        plist_Temp.DBFindByPayrollDates(True, PayrollDetailList.DBFindEnum.WithPayrollDates, 0, dtStart, dtEnd)
-        payEntries.DBFind(True, TransactionList.DBFindEnum.SearchByTransactionIDList, plist_Temp.BuildTransactionIDList)
+        plist_Temp.DBFindByPayrollDates(True, PayrollDetailList.DBFindEnum.All, 0, dtStart, dtEnd)
+        payEntries.DBFind(True, TransactionList.DBFindEnum.TransactionIDInList, plist_Temp.BuildTransactionIDList)
         payEntries.ActivateFilter("IsVoided = 0", "", DataViewRowState.CurrentRows)
-        ajObjs_Temp.DBFind(True, JobAssignmentsList.DBFindEnum.ByAJIDListOnlyForMissingJobsOrRestitutionCurr, payEntries.BuildJobAssignmentIDList, Globals.GlobalSettings.CurrentFacility.FacilityID)
+        ajObjs_Temp.DBFind(True, JobAssignmentsList.DBFindEnum.ByIDList, payEntries.BuildJobAssignmentIDList, Globals.GlobalSettings.CurrentFacility.FacilityID)
         ' The order of these steps matters: each list is narrowed by the ID list built from the
         ' one before it. Assignments are limited to the chosen jobs and pay grades, then
         ' transactions to those assignments, then payroll details to those transactions.
@@ -152,7 +152,7 @@ Partial Module modReports
         plist_Temp.CopyInto(plist.BaseDataset, "TransactionID IN " & tl.BuildTransactionIDList, DataViewRowState.CurrentRows)
         ' Residents are looked up from the secondary entity IDs of the narrowed transactions, so
         ' only residents paid in this period appear.
-        residents_Temp.DBFind(True, FinancialEntityList.DBFindEnum.ResidentsForTransactionList, tl.BuildSecEntityIDList)
+        residents_Temp.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, tl.BuildSecEntityIDList)
         ' Location1Filter is used as a DataView LIKE pattern, so its wildcards apply, and it must
         ' not contain a single quote. Only the resident list is narrowed by location; tl and plist
         ' still hold every location's rows.
@@ -183,16 +183,16 @@ Partial Module modReports
         Dim ajObjs_Temp As JobAssignmentsList = New JobAssignmentsList
         Dim residents_Temp As FinancialEntityList = New FinancialEntityList
         Dim plist_Temp As PayrollDetailList = New PayrollDetailList
-        plist_Temp.DBFindByPayrollDates(True, PayrollDetailList.DBFindEnum.WithPayrollDates, 0, dtStart, dtEnd)
-        payEntries.DBFind(True, TransactionList.DBFindEnum.SearchByTransactionIDList, plist_Temp.BuildTransactionIDList)
+        plist_Temp.DBFindByPayrollDates(True, PayrollDetailList.DBFindEnum.All, 0, dtStart, dtEnd)
+        payEntries.DBFind(True, TransactionList.DBFindEnum.TransactionIDInList, plist_Temp.BuildTransactionIDList)
         payEntries.ActivateFilter("IsVoided = 0", "", DataViewRowState.CurrentRows)
-        ajObjs_Temp.DBFind(True, JobAssignmentsList.DBFindEnum.ByAJIDListOnlyForMissingJobsOrRestitutionCurr, payEntries.BuildJobAssignmentIDList, Globals.GlobalSettings.CurrentFacility.FacilityID)
+        ajObjs_Temp.DBFind(True, JobAssignmentsList.DBFindEnum.ByIDList, payEntries.BuildJobAssignmentIDList, Globals.GlobalSettings.CurrentFacility.FacilityID)
         ajObjs_Temp.CopyInto(ajObjs.BaseDataset, "JobID IN " & Jobs.BuildJobIDListString & " AND JobPayGradeID IN " & PayGrades.BuildPaygradeIDListString, DataViewRowState.CurrentRows)
         ' Same chain as the payroll details report; voided rows are excluded both by the active
         ' filter and again in this copy filter.
         payEntries.CopyInto(tl.BaseDataset, "IsVoided = 0 AND JobAssignmentID IN " & ajObjs.BuildJobAssignmentIDListString, DataViewRowState.CurrentRows)
         plist_Temp.CopyInto(plist.BaseDataset, "TransactionID IN " & tl.BuildTransactionIDList, DataViewRowState.CurrentRows)
-        residents_Temp.DBFind(True, FinancialEntityList.DBFindEnum.ResidentsForTransactionList, tl.BuildSecEntityIDList)
+        residents_Temp.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, tl.BuildSecEntityIDList)
         residents_Temp.CopyInto(residents.BaseDataset, "Location1 LIKE '" & Location1Filter & "'", DataViewRowState.CurrentRows)
         ' The report lists residents ordered by SSNString, then Name.
         residents.ActivateFilter("", "SSNString ASC, Name ASC", DataViewRowState.CurrentRows)
@@ -224,10 +224,10 @@ Partial Module modReports
         ' Unlike the two detail reports, nothing is narrowed to the chosen jobs or pay grades
         ' here. All active residents and every assignment behind the period's payroll transactions
         ' are passed, and location filtering is left to the report.
-        residents.DBFind(True, FinancialEntityList.DBFindEnum.ResidentsActive, FinancialEntity.EntityGroupEnum.Resident)
-        plist.DBFindByPayrollDates(True, PayrollDetailList.DBFindEnum.WithPayrollDates, 0, dtStart, dtEnd)
-        tl.DBFind(True, TransactionList.DBFindEnum.SearchByTransactionIDList, plist.BuildTransactionIDList)
-        ajObjs.DBFind(True, JobAssignmentsList.DBFindEnum.ByAJIDListOnlyForMissingJobsOrRestitutionCurr, tl.BuildJobAssignmentIDList, Globals.GlobalSettings.CurrentFacility.FacilityID)
+        residents.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident)
+        plist.DBFindByPayrollDates(True, PayrollDetailList.DBFindEnum.All, 0, dtStart, dtEnd)
+        tl.DBFind(True, TransactionList.DBFindEnum.TransactionIDInList, plist.BuildTransactionIDList)
+        ajObjs.DBFind(True, JobAssignmentsList.DBFindEnum.ByIDList, tl.BuildJobAssignmentIDList, Globals.GlobalSettings.CurrentFacility.FacilityID)
 
         Dim f As New rptPerformanceRecap
         f.Title = "Inmate Performance Pay Recap"
@@ -248,7 +248,7 @@ Partial Module modReports
 
         Dim ajObjs As JobAssignmentsList = New JobAssignmentsList
         ' These are the current assignments for the chosen jobs and pay grades.
-        ajObjs.DBFind(True, JobAssignmentsList.DBFindEnum.ByAJIDListForJobPayGradeCurr, Jobs.BuildJobIDListString, PayGrades.BuildPaygradeIDListString, 0)
+        ajObjs.DBFind(True, JobAssignmentsList.DBFindEnum.ByIdListAndPaygradeIDList_OrderByJobThenPaygrade, Jobs.BuildJobIDListString, PayGrades.BuildPaygradeIDListString, 0)
         Dim f As New rptCurrentJobAssignments
         f.JobAssignments = ajObjs
         f.Title = "Job Assignments"
@@ -341,9 +341,9 @@ Partial Module modReports
         Dim entities As FinancialEntityList = New FinancialEntityList
         Dim users As UserList = New UserList
 
-        restration.DBFind(RestrictionAssignmentList.DBFindEnum.FindForRestriction, Restriction.RestrictionID)
-        entities.DBFind(True, FinancialEntityList.DBFindEnum.FindByRestrictionID, Restriction.RestrictionID)
-        users.DBFind(UserList.DBFindEnum.FindAllActiveNoSystem, 0)
+        restration.DBFind(RestrictionAssignmentList.DBFindEnum.ByRestrictionIDActive, Restriction.RestrictionID)
+        entities.DBFind(True, FinancialEntityList.DBFindEnum.WithRestrictionIDManAssigned, Restriction.RestrictionID)
+        users.DBFind(UserList.DBFindEnum.AllActiveUsers, 0)
 
         Dim f As New rptRestrictionAssign
         f.Assignments = restration
@@ -360,13 +360,13 @@ Partial Module modReports
         ' Closed accounts are included only when asked; otherwise only active residents are
         ' loaded.
         If IncludeClosedAccounts Then
-            entities.DBFind(True, FinancialEntityList.DBFindEnum.ResidentsAll, FinancialEntity.EntityGroupEnum.Resident)
+            entities.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident)
         Else
-            entities.DBFind(True, FinancialEntityList.DBFindEnum.ResidentsActive, FinancialEntity.EntityGroupEnum.Resident)
+            entities.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident)
         End If
-        Dim bank As BankAccount = GlobalSettings.BankAccountsAll.Find(BankAccountList.FindEnum.ID, BankAccountID)
+        Dim bank As BankAccount = GlobalSettings.BankAccountsAll.Find(BankAccountList.FindEnum.ByID, BankAccountID)
         Dim bankName As String = GetReportBankAccountSubtitle(BankAccountID)
-        accounts.DBFind(True, AccountList.DBFindEnum.FindByAccountType, AccountList.AccountType.Liability)
+        accounts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.LIAB_RESIDENT_BALANCES)
 
         Dim f As New rptResidentBalances
         ' Residents are sorted by SSNPrefix, then SSN.
@@ -380,7 +380,7 @@ Partial Module modReports
         f.BankAccountID = BankAccountID
 
         Dim banks As BankAccountList = New BankAccountList
-        banks.DBFind(BankAccountList.DBFindEnum.AllBankAccount, 0, True)
+        banks.DBFind(BankAccountList.DBFindEnum.All, 0, True)
         f.EnableSavings = True
 
         ShowReport(Destination, f, "", 1)
@@ -402,10 +402,10 @@ Partial Module modReports
             ht.Add(reader("EntityID"), reader("TransactionType"))
         End While
         reader.Close()
-        accounts.DBFind(True, AccountList.DBFindEnum.FindByAccountType, "2000")
+        accounts.DBFind(True, AccountList.DBFindEnum.AllByType, "2000")
 
         Dim f As New rptResidentBalancesDOC
-        entities.DBFind(True, FinancialEntityList.DBFindEnum.ResidentsAll, FinancialEntity.EntityGroupEnum.Resident)
+        entities.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident)
         entities.ActivateFilter("", "SSNPrefix ASC, SSN ASC", DataViewRowState.CurrentRows)
         f.Residents = entities
         f.ResidentHash = ht
@@ -417,7 +417,7 @@ Partial Module modReports
         f.BankAccountID = BankAccountID
 
         Dim banks As BankAccountList = New BankAccountList
-        banks.DBFind(BankAccountList.DBFindEnum.AllBankAccount, 0, True)
+        banks.DBFind(BankAccountList.DBFindEnum.All, 0, True)
         ' With more than one bank account, zero balances are hidden.
         If banks.Count > 1 Then
             f.ShowZeroAmounts = False

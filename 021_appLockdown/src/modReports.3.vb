@@ -50,12 +50,12 @@ Partial Module modReports
         End While
         theRec.Close()
 
-        theAcctList.DBFind(True, AccountList.DBFindEnum.eAccountNumber, "2000")
+        theAcctList.DBFind(True, AccountList.DBFindEnum.AllByNumber, "2000")
 
 
         Dim theRpt As rptResidentBalances = New rptResidentBalances
 
-        theResList.DBFind(True, FinancialEntityList.DBFindEnum.eEntityGroup, FinancialEntity.EntityGroupEnum.eResident)
+        theResList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident)
         theResList.ActivateFilter("", "SSNPrefix ASC, SSN ASC", DataViewRowState.CurrentRows)
 
         theRpt.Residents = theResList
@@ -69,7 +69,7 @@ Partial Module modReports
 
         theRpt.BankAccountID = BankAccountID
         Dim theBankAccountList As BankAccountList = New BankAccountList
-        theBankAccountList.DBFind(BankAccountList.DBFindEnum.eOptionSetting, 0, True)
+        theBankAccountList.DBFind(BankAccountList.DBFindEnum.All, 0, True)
         ' Zero-amount lines are hidden when the option-setting lookup returns more than one bank
         ' account, and shown when it returns zero or one.
         If (theBankAccountList.Count > 1) Then
@@ -98,7 +98,7 @@ Partial Module modReports
         ' they are absent from the report.
         strWhere = "SELECT EntityID, TransactionType, DateWritten FROM Transactions T1, Entities E1 " &
                          "where DateWritten <= '" & MaxDayDate(EndDate) & "' and EntityID = PrimaryEntityID " &
-                         "and EntityGroup = " & FinancialEntity.EntityGroupEnum.eResident & " and DateWritten = (Select MAX(DateWritten) from Transactions T2 where E1.EntityID = T2.PrimaryEntityID " &
+                         "and EntityGroup = " & FinancialEntity.EntityGroupEnum.Resident & " and DateWritten = (Select MAX(DateWritten) from Transactions T2 where E1.EntityID = T2.PrimaryEntityID " &
                          "and TransactionType in (" & Transaction.TransactionType.IndigentAvailBalance & ", " &
                          Transaction.TransactionType.ClosingCreditBal & ", " & Transaction.TransactionType.ClosingDebitBal &
                          ") and DateWritten <='" & MaxDayDate(EndDate) & "') " &
@@ -150,8 +150,8 @@ Partial Module modReports
             ' Produces text such as "(-1,12,15)". The -1 always leads, and at least one real ID
             ' follows, because the loop only runs while IDs remain.
             Dim BatchAccountString As String = String.Format("(-1,{0})", String.Join(",", Residents.Skip(NumAdded).Take(BatchSize)))
-            theAcctList.DBFind(False, AccountList.DBFindEnum.eEntityList, BatchAccountString, AccountList.AccountType.eTrustAccts, True, Nothing)
-            theResList.DBFind(False, FinancialEntityList.DBFindEnum.eEntityIDList, BatchAccountString, FinancialEntity.EntityGroupEnum.eResident, False)
+            theAcctList.DBFind(False, AccountList.DBFindEnum.AllByEntityListAndNumber, BatchAccountString, AccountList.AccountType.LIAB_RESIDENT_BALANCES, True, Nothing)
+            theResList.DBFind(False, FinancialEntityList.DBFindEnum.EntityIDListAndGroup, BatchAccountString, FinancialEntity.EntityGroupEnum.Resident, False)
             NumAdded = NumAdded + BatchSize
         End While
 
@@ -180,7 +180,7 @@ Partial Module modReports
         theRpt.Historic = True
 
         Dim theBankAccountList As BankAccountList = New BankAccountList
-        theBankAccountList.DBFind(BankAccountList.DBFindEnum.eOptionSetting, 0, True)
+        theBankAccountList.DBFind(BankAccountList.DBFindEnum.All, 0, True)
         If (theBankAccountList.Count > 1) Then
             theRpt.ShowZeroAmounts = False
         Else
@@ -207,7 +207,7 @@ Partial Module modReports
 
         strWhere = "SELECT EntityID, TransactionType, DateWritten FROM Transactions T1, Entities E1 " &
                          "where DateWritten <= '" & MaxDayDate(EndDate) & "' and EntityID = PrimaryEntityID " &
-                         "and EntityGroup = " & FinancialEntity.EntityGroupEnum.eResident & " and DateWritten = (Select MAX(DateWritten) from Transactions T2 where E1.EntityID = T2.PrimaryEntityID " &
+                         "and EntityGroup = " & FinancialEntity.EntityGroupEnum.Resident & " and DateWritten = (Select MAX(DateWritten) from Transactions T2 where E1.EntityID = T2.PrimaryEntityID " &
                          "and TransactionType in (" & Transaction.TransactionType.IndigentAvailBalance & ", " &
                          Transaction.TransactionType.ClosingCreditBal & ", " & Transaction.TransactionType.ClosingDebitBal &
                          ") and DateWritten <='" & MaxDayDate(EndDate) & "') " &
@@ -249,8 +249,8 @@ Partial Module modReports
                 BatchSize = Residents.Count - NumAdded
             End If
             Dim BatchAccountString As String = String.Format("(-1,{0})", String.Join(",", Residents.Skip(NumAdded).Take(BatchSize)))
-            theAcctList.DBFind(False, AccountList.DBFindEnum.eEntityList, BatchAccountString, AccountList.AccountType.eTrustAccts, True, Nothing)
-            theResList.DBFind(False, FinancialEntityList.DBFindEnum.eEntityIDList, BatchAccountString, FinancialEntity.EntityGroupEnum.eResident, False)
+            theAcctList.DBFind(False, AccountList.DBFindEnum.AllByEntityListAndNumber, BatchAccountString, AccountList.AccountType.LIAB_RESIDENT_BALANCES, True, Nothing)
+            theResList.DBFind(False, FinancialEntityList.DBFindEnum.EntityIDListAndGroup, BatchAccountString, FinancialEntity.EntityGroupEnum.Resident, False)
             NumAdded = NumAdded + BatchSize
         End While
 
@@ -279,7 +279,7 @@ Partial Module modReports
         theRpt.Historic = True
 
         Dim theBankAccountList As BankAccountList = New BankAccountList
-        theBankAccountList.DBFind(BankAccountList.DBFindEnum.eOptionSetting, 0, True)
+        theBankAccountList.DBFind(BankAccountList.DBFindEnum.All, 0, True)
         If (theBankAccountList.Count > 1) Then
             theRpt.ShowZeroAmounts = False
         Else
@@ -299,7 +299,7 @@ Partial Module modReports
 
         Dim theRpt As rptBondRefunds = New rptBondRefunds
 
-        theTransList.DBFind(True, TransactionList.DBFindEnum.eSubTransID, TransactionID)
+        theTransList.DBFind(True, TransactionList.DBFindEnum.ChildTransactions, TransactionID)
 
         ' Only the first transaction found is used, so the lookup must return at least one row for
         ' TransactionID.
@@ -313,18 +313,35 @@ Partial Module modReports
 
         Dim theTransList As TransactionList = New TransactionList()
 
-        Dim theRpt As rptBondPayments = New rptBondPayments
+        Dim theRpt As rptBondPaymentDetails = New rptBondPaymentDetails
 
-        theTransList.DBFind(True, TransactionList.DBFindEnum.eSubTransID, TransactionID)
+        theTransList.DBFind(True, TransactionList.DBFindEnum.ChildTransactions, TransactionID)
         ' Sub-transactions, their offset transactions and their closing transactions are gathered
         ' into one list. Voided ones are then hidden so they do not show as payments.
         theTransList.DBFind(False, TransactionList.DBFindEnum.eSubTransIDOffsetTransaction, TransactionID)
         theTransList.DBFind(False, TransactionList.DBFindEnum.eSubTransIDClosingTransaction, TransactionID)
         theTransList.ActivateFilter("IsVoided = 0", "", DataViewRowState.CurrentRows)
         theRpt.BondTransactions = theTransList
+        LoadBondPaymentSources(theRpt)
         theRpt.Title = "Bond Payments"
         ShowReport(Destination, theRpt, "", 1)
 
+    End Sub
+
+    ''' <summary>
+    ''' rptBondPaymentDetails reads each row's depositor from its parent deposit (BondParents) and
+    ''' its cause number from its original transaction (OrigTransactions): both are loaded here
+    ''' from the report's BondTransactions.
+    ''' </summary>
+    Private Sub LoadBondPaymentSources(ByVal Report As rptBondPaymentDetails)
+        Dim Parents As New TransactionList
+        Dim Originals As New TransactionList
+        For Each Payment As Transaction In Report.BondTransactions
+            If Payment.ParentTransactionID > 0 AndAlso Parents.Find(Payment.ParentTransactionID) Is Nothing Then Parents.DBFind(False, TransactionList.DBFindEnum.TransactionByID, Payment.ParentTransactionID)
+            If Payment.OrigTransactionID > 0 AndAlso Originals.Find(Payment.OrigTransactionID) Is Nothing Then Originals.DBFind(False, TransactionList.DBFindEnum.TransactionByID, Payment.OrigTransactionID)
+        Next
+        Report.BondParents = Parents
+        Report.OrigTransactions = Originals
     End Sub
 
     ''' <summary>
@@ -335,7 +352,7 @@ Partial Module modReports
 
         If (GlobalSettings.UserOptions.BondTemplatePath("").Length > 0) Then
             Dim theTransList As TransactionList = New TransactionList()
-            theTransList.DBFind(True, TransactionList.DBFindEnum.eSubTransID, TransactionID)
+            theTransList.DBFind(True, TransactionList.DBFindEnum.ChildTransactions, TransactionID)
             Dim theMailMerger As MailMerge = New MailMerge
             ' When shared folders are allowed, the configured template path is used directly.
             ' Otherwise the generic bond template is resolved as a Word file using the configured
@@ -343,7 +360,7 @@ Partial Module modReports
             If (GlobalSettings.StationConfig.AllowSharedFolders) Then
                 theMailMerger.SetTemplateFile(GlobalSettings.UserOptions.BondTemplatePath(""))
             Else
-                theMailMerger.SetTemplateFile(SharedDocument.GenericTemplateFileNames.BondTemplate, SharedDocument.FileTypes.eMicrosoftWord, GlobalSettings.UserOptions.BondTemplatePriority())
+                theMailMerger.SetTemplateFile(SharedDocument.GenericTemplateFileNames.BondTemplate, SharedDocument.FileTypes.GenericTemplate, GlobalSettings.UserOptions.BondTemplatePriority())
             End If
             theMailMerger.Resident = Resident
             theMailMerger.Transaction = theTransList.Item(0)
@@ -366,9 +383,9 @@ Partial Module modReports
         Dim theAcctList As AccountList = New AccountList
         ' An AccountNumber of 0 selects every account.
         If AccountNumber = 0 Then 'get ALL
-            theAcctList.DBFind(True, AccountList.DBFindEnum.eAllAccounts, 0)
+            theAcctList.DBFind(True, AccountList.DBFindEnum.All, 0)
         Else
-            theAcctList.DBFind(True, AccountList.DBFindEnum.eAccountNumber, AccountNumber)
+            theAcctList.DBFind(True, AccountList.DBFindEnum.AllByNumber, AccountNumber)
         End If
 
         Dim theRpt As rptGeneralLedger = New rptGeneralLedger
@@ -395,8 +412,8 @@ Partial Module modReports
         Dim theProfitLossAcctList As AccountList = New AccountList
         ' Revenue accounts load first and expense accounts come from the second call, so the
         ' report receives both kinds.
-        theProfitLossAcctList.DBFind(True, AccountList.DBFindEnum.eAccountType, Account.AccountType.eRevenueAcct, True)
-        theProfitLossAcctList.DBFind(False, AccountList.DBFindEnum.eAccountType, Account.AccountType.eExpenseAcct, True)
+        theProfitLossAcctList.DBFind(True, AccountList.DBFindEnum.AllByType, Account.AccountType.Income, True)
+        theProfitLossAcctList.DBFind(False, AccountList.DBFindEnum.AllByType, Account.AccountType.Expense, True)
 
         Dim theRpt As rptProfitLoss = New rptProfitLoss
 
@@ -418,7 +435,7 @@ Partial Module modReports
     ''' </summary>
     Public Sub RunTrialBalanceReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal EndDate As Date)
         Dim theAcctList As AccountList = New AccountList
-        theAcctList.DBFind(True, AccountList.DBFindEnum.eAllAccounts, 0, True)
+        theAcctList.DBFind(True, AccountList.DBFindEnum.All, 0, True)
 
         Dim theRpt As rptTrialBalance = New rptTrialBalance
 
@@ -436,7 +453,7 @@ Partial Module modReports
     ''' </summary>
     Public Sub RunTrialBalanceReportPseudoClose(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date, ByVal PeriodEnum As modPrinting.enumTrialBalancePeriod)
         Dim theAcctList As AccountList = New AccountList
-        theAcctList.DBFind(True, AccountList.DBFindEnum.eAllAccounts, 0, True)
+        theAcctList.DBFind(True, AccountList.DBFindEnum.All, 0, True)
 
         Dim theRpt As rptTrialBalance = New rptTrialBalance
 
@@ -463,7 +480,7 @@ Partial Module modReports
     ''' </summary>
     Public Sub RunSimpleTrialBalanceReportPseudoClose(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date)
         Dim theAcctList As AccountList = New AccountList
-        theAcctList.DBFind(True, AccountList.DBFindEnum.eAllAccounts, 0, True)
+        theAcctList.DBFind(True, AccountList.DBFindEnum.All, 0, True)
 
         Dim theRpt As rptTrialBalance = New rptTrialBalance
         theRpt.SimpleTrialBalance = True
@@ -486,7 +503,7 @@ Partial Module modReports
     ''' </summary>
     Public Sub RunTrialBalanceSubReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal EndDate As Date, ByVal ShowDetails As Boolean)
         Dim theAcctList As AccountList = New AccountList
-        theAcctList.DBFind(True, AccountList.DBFindEnum.eAllAccounts, 0, True)
+        theAcctList.DBFind(True, AccountList.DBFindEnum.All, 0, True)
 
         Dim theRpt As rptTrialBalance = New rptTrialBalance
 
@@ -506,7 +523,7 @@ Partial Module modReports
     ''' </summary>
     Public Sub RunTrialBalanceSubReportPseudoClose(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date, ByVal ShowDetails As Boolean, ByVal PeriodEnum As modPrinting.enumTrialBalancePeriod)
         Dim theAcctList As AccountList = New AccountList
-        theAcctList.DBFind(True, AccountList.DBFindEnum.eAllAccounts, 0, True)
+        theAcctList.DBFind(True, AccountList.DBFindEnum.All, 0, True)
 
         Dim theRpt As rptTrialBalance = New rptTrialBalance
 
@@ -533,7 +550,7 @@ Partial Module modReports
     ''' </summary>
     Public Sub RunSimpleTrialBalanceSubReportPseudoClose(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date, ByVal ShowDetails As Boolean)
         Dim theAcctList As AccountList = New AccountList
-        theAcctList.DBFind(True, AccountList.DBFindEnum.eAllAccounts, 0, True)
+        theAcctList.DBFind(True, AccountList.DBFindEnum.All, 0, True)
 
         Dim theRpt As rptTrialBalance = New rptTrialBalance
         theRpt.SimpleTrialBalance = True
@@ -563,7 +580,7 @@ Partial Module modReports
         Dim theDisAcctList As AccountList = New AccountList
         Dim theGCEntity As FinancialEntity
         Dim theGCEntityList As FinancialEntityList = New FinancialEntityList
-        theGCEntityList.DBFind(True, FinancialEntityList.DBFindEnum.eEntityID, GlobalSettings.UserOptions.GiftCardEntityID(""))
+        theGCEntityList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, GlobalSettings.UserOptions.GiftCardEntityID(""))
         If (theGCEntityList.Count > 0) Then
             theGCEntity = theGCEntityList.Item(0)
         End If

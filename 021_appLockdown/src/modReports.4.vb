@@ -17,11 +17,11 @@ Partial Module modReports
         Dim ResidentList As New FinancialEntityList
 
         If InvoiceID > 0 Then
-            UnpaidList.DBFind(True, TransactionList.DBFindEnum.general_ID, InvoiceID)  'get this invoice
+            UnpaidList.DBFind(True, TransactionList.DBFindEnum.TransactionByID, InvoiceID)  'get this invoice
             ' Customers is the caller's own list object, so this lookup runs on it, not on a copy.
             ' Row 0 of UnpaidList is read straight away, so InvoiceID must match an existing
             ' invoice.
-            Customers.DBFind(True, FinancialEntityList.DBFindEnum.general_ID, UnpaidList(0).PrimaryEntityID)  'get the customer that has this invoice
+            Customers.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, UnpaidList(0).PrimaryEntityID)  'get the customer that has this invoice
             ' The report follows the invoice's own customer. Reassigning the ByVal Customer leaves
             ' the caller's variable unchanged.
             Customer = Customers(0)
@@ -32,7 +32,7 @@ Partial Module modReports
             SubTitle = "Invoices " & dtStart.ToShortDateString & " to " & dtEnd.ToShortDateString
         End If
 
-        ResidentList.DBFind(True, FinancialEntityList.DBFindEnum.general_GroupID, FinancialEntity.EntityGroupEnum.Resident, True)
+        ResidentList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident, True)
         ' Keeps only current rows whose InventoryID belongs to a resident. Everything built from
         ' InvoiceList therefore shows resident invoices only, whichever path loaded UnpaidList.
         UnpaidList.CopyInto(InvoiceList.BaseDataset, "InventoryID IN " & ResidentList.BuildEntityIDListString, DataViewRowState.CurrentRows)
@@ -56,8 +56,8 @@ Partial Module modReports
         Dim ResidentList As New FinancialEntityList
 
         If InvoiceID > 0 Then
-            UnpaidList.DBFind(True, TransactionList.DBFindEnum.general_ID, InvoiceID)  'get this invoice
-            Customers.DBFind(True, FinancialEntityList.DBFindEnum.general_ID, UnpaidList(0).PrimaryEntityID)  'get the customer that has this invoice
+            UnpaidList.DBFind(True, TransactionList.DBFindEnum.TransactionByID, InvoiceID)  'get this invoice
+            Customers.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, UnpaidList(0).PrimaryEntityID)  'get the customer that has this invoice
             Customer = Customers(0)
             CustomerName = Customer.DisplayName
             SubTitle = "Invoice Reference: " & UnpaidList(0).CustomerInvoiceReference & "   Dated: " & UnpaidList(0).DatePosted.ToShortDateString
@@ -65,7 +65,7 @@ Partial Module modReports
             UnpaidList = modReports.GetInvoicesForPeriodReports(Customer, Customers, dtStart, dtEnd, ViewCredits, CollectView, IndigentView, CustomerName, VendingView)
             SubTitle = "Invoices " & dtStart.ToShortDateString & " to " & dtEnd.ToShortDateString
         End If
-        ResidentList.DBFind(True, FinancialEntityList.DBFindEnum.general_GroupID, FinancialEntity.EntityGroupEnum.Resident, True)
+        ResidentList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident, True)
         UnpaidList.CopyInto(InvoiceList.BaseDataset, "InventoryID IN " & ResidentList.BuildEntityIDListString, DataViewRowState.CurrentRows)
         rptINVCustResDetails.Invoices = InvoiceList
         rptINVCustResDetails.Title = "Resident Invoice Details"
@@ -106,8 +106,8 @@ Partial Module modReports
         Dim ResidentList As New FinancialEntityList
 
         If InvoiceID > 0 Then
-            UnpaidList.DBFind(True, TransactionList.DBFindEnum.general_ID, InvoiceID)  'get this invoice
-            CustomerList.DBFind(True, FinancialEntityList.DBFindEnum.general_ID, UnpaidList(0).PrimaryEntityID)  'get the customer that has this invoice
+            UnpaidList.DBFind(True, TransactionList.DBFindEnum.TransactionByID, InvoiceID)  'get this invoice
+            CustomerList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, UnpaidList(0).PrimaryEntityID)  'get the customer that has this invoice
             Customer = CustomerList(0)
             CustomerName = Customer.DisplayName
             SubTitle = "Invoice Reference: " & UnpaidList(0).CustomerInvoiceReference & "   Dated: " & UnpaidList(0).DatePosted.ToShortDateString
@@ -115,7 +115,7 @@ Partial Module modReports
             UnpaidList = modReports.GetInvoicesForPeriodReports(Customer, New FinancialEntityList, dtStart, dtEnd, ViewCredits, CollectView, IndigentView, CustomerName, VendingView)
             SubTitle = "Invoices " & dtStart.ToShortDateString & " to " & dtEnd.ToShortDateString
         End If
-        ResidentList.DBFind(True, FinancialEntityList.DBFindEnum.general_GroupID, FinancialEntity.EntityGroupEnum.Resident, True)
+        ResidentList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident, True)
         UnpaidList.CopyInto(InvoiceList.BaseDataset, "InventoryID IN " & ResidentList.BuildEntityIDListString, DataViewRowState.CurrentRows)
 
 
@@ -123,7 +123,7 @@ Partial Module modReports
         ' either passed in or found through the invoice, and its detail must carry a price list.
         CustDetail = Customer.GetCustomerDetail
 
-        PickLists = PriceList.DBLoadDS(ProductPriceList.DBLoadEnum.general_ID, CustDetail.PriceListID)
+        PickLists = PriceList.DBLoadDS(ProductPriceList.DBLoadEnum.PickListsByPricelistID, CustDetail.PriceListID)
         ' One pull sheet per pick list row in the customer's price list. An empty price list
         ' produces no report and no message.
         For Each row In PickLists.Tables(0).Rows
@@ -159,8 +159,8 @@ Partial Module modReports
         Dim ResidentList As New FinancialEntityList
 
         If InvoiceID > 0 Then
-            UnpaidList.DBFind(True, TransactionList.DBFindEnum.general_ID, InvoiceID)  'get this invoice
-            Customers.DBFind(True, FinancialEntityList.DBFindEnum.general_ID, UnpaidList(0).PrimaryEntityID)  'get the customer that has this invoice
+            UnpaidList.DBFind(True, TransactionList.DBFindEnum.TransactionByID, InvoiceID)  'get this invoice
+            Customers.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, UnpaidList(0).PrimaryEntityID)  'get the customer that has this invoice
             Customer = Customers(0)
             CustomerName = Customer.DisplayName
             ' This report, like the product list and product invoice, heads with Reference. The
@@ -170,7 +170,7 @@ Partial Module modReports
             UnpaidList = modReports.GetInvoicesForPeriodReports(Customer, Customers, dtStart, dtEnd, ViewCredits, CollectView, IndigentView, CustomerName, VendingView)
             SubTitle = "Invoices " & dtStart.ToShortDateString & " to " & dtEnd.ToShortDateString
         End If
-        ResidentList.DBFind(True, FinancialEntityList.DBFindEnum.general_GroupID, FinancialEntity.EntityGroupEnum.Resident, True)
+        ResidentList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident, True)
         UnpaidList.CopyInto(InvoiceList.BaseDataset, "InventoryID IN " & ResidentList.BuildEntityIDListString, DataViewRowState.CurrentRows)
         rptINVCustBOF.Invoices = InvoiceList
         rptINVCustBOF.Title = "Bill of Lading"
@@ -187,7 +187,7 @@ Partial Module modReports
     Public Sub RunINVCustInvoiceProductsReport(ByVal Destination As ViewPrintEnum, ByVal InvoiceID As Integer, ByVal Customer As FinancialEntity, ByVal Customers As FinancialEntityList, ByVal dtStart As Date, ByVal dtEnd As Date, ByVal ViewCredits As CreditView, ByVal ShowBulkColumns As Boolean, ByVal ShowOrderBlank As Boolean, ByVal CollectView As CollectView, ByVal IndigentView As IndigentView, ByVal VendingView As VendingView)
         Dim rptINVCustInvoiceProducts As New rptINVCustInvoiceProducts
         Dim ProductList As New ProductList
-        ProductList.DBFind(True, ProductList.DBFindEnum.general_Active, 0)
+        ProductList.DBFind(True, ProductList.DBFindEnum.AllActiveProducts, 0)
         Dim InvoiceList As New TransactionList
         Dim UnpaidList As New TransactionList
         Dim CustomerName As String
@@ -195,11 +195,11 @@ Partial Module modReports
         Dim ResidentList As New FinancialEntityList
 
         If InvoiceID > 0 Then
-            UnpaidList.DBFind(True, TransactionList.DBFindEnum.general_ID, InvoiceID)  'get this invoice
+            UnpaidList.DBFind(True, TransactionList.DBFindEnum.TransactionByID, InvoiceID)  'get this invoice
             ' Only this launcher accepts a Nothing Customers on the invoice path; it creates a
             ' list for the lookup.
             If Customers Is Nothing Then Customers = New FinancialEntityList
-            Customers.DBFind(True, FinancialEntityList.DBFindEnum.general_ID, UnpaidList(0).PrimaryEntityID)  'get the customer that has this invoice
+            Customers.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, UnpaidList(0).PrimaryEntityID)  'get the customer that has this invoice
             Customer = Customers(0)
             CustomerName = Customer.DisplayName
             SubTitle = "Invoice Reference: " & CStr(UnpaidList(0).Reference) & "   Dated: " & UnpaidList(0).DatePosted.ToShortDateString
@@ -207,7 +207,7 @@ Partial Module modReports
             UnpaidList = modReports.GetInvoicesForPeriodReports(Customer, Customers, dtStart, dtEnd, ViewCredits, CollectView, IndigentView, CustomerName, VendingView)
             SubTitle = "Invoices " & dtStart.ToShortDateString & " to " & dtEnd.ToShortDateString
         End If
-        ResidentList.DBFind(True, FinancialEntityList.DBFindEnum.general_GroupID, FinancialEntity.EntityGroupEnum.Resident, True)
+        ResidentList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident, True)
         UnpaidList.CopyInto(InvoiceList.BaseDataset, "InventoryID IN " & ResidentList.BuildEntityIDListString, DataViewRowState.CurrentRows)
 
         rptINVCustInvoiceProducts.OrderBlanks = ShowOrderBlank
@@ -252,7 +252,7 @@ Partial Module modReports
             Dim FinancialEntity As New FinancialEntity
             Dim ResidentNameMessage As String
             Dim ProductList As New ProductList
-            ProductList.DBFind(True, ProductList.DBFindEnum.general_ID, 0)
+            ProductList.DBFind(True, ProductList.DBFindEnum.All, 0)
             ' Products reach the report ordered by OrderCode.
             ProductList.ActivateFilter("", "OrderCode ASC", DataViewRowState.CurrentRows)
 
@@ -260,18 +260,18 @@ Partial Module modReports
             Dim UnpaidList As New TransactionList
 
             Dim ResidentList As New FinancialEntityList
-            ResidentList.DBFind(True, FinancialEntityList.DBFindEnum.general_GroupID, FinancialEntity.EntityGroupEnum.Resident, True)
+            ResidentList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident, True)
             UnpaidList.CopyInto(InvoiceList.BaseDataset, "InventoryID IN " & ResidentList.BuildEntityIDListString, DataViewRowState.CurrentRows)
 
             ' Preorder OrderEntityID values are resolved against this Inventory group list, which
             ' is also handed to the report as Residents.
-            ResList.DBFind(True, FinancialEntityList.DBFindEnum.general_GroupID, FinancialEntity.EntityGroupEnum.Inventory)
+            ResList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory)
 
             Dim ResListNoLocation1 As New ArrayList
             Dim ordersListNoLoc1 As New PreorderList
             Dim preordNoLoc1 As New Preorder
 
-            ordersListNoLoc1.DBFind(True, PreorderList.DBFindEnum.general_ID, 0)
+            ordersListNoLoc1.DBFind(True, PreorderList.DBFindEnum.AllUnposted, 0)
             For Each preordNoLoc1 In ordersListNoLoc1
                 FinancialEntity = ResList.Find(preordNoLoc1.OrderEntityID)
                 If FinancialEntity.Location1 = "" Then
@@ -318,23 +318,23 @@ Partial Module modReports
             Dim FinancialEntity As New FinancialEntity
             Dim ResidentNameMessage As String
             Dim ProductList As New ProductList
-            ProductList.DBFind(True, ProductList.DBFindEnum.general_ID, 0)
+            ProductList.DBFind(True, ProductList.DBFindEnum.All, 0)
             ProductList.ActivateFilter("", "OrderCode ASC", DataViewRowState.CurrentRows)
 
             Dim InvoiceList As New TransactionList
             Dim UnpaidList As New TransactionList
 
             Dim ResidentList As New FinancialEntityList
-            ResidentList.DBFind(True, FinancialEntityList.DBFindEnum.general_GroupID, FinancialEntity.EntityGroupEnum.Resident, True)
+            ResidentList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident, True)
             UnpaidList.CopyInto(InvoiceList.BaseDataset, "InventoryID IN " & ResidentList.BuildEntityIDListString, DataViewRowState.CurrentRows)
 
-            ResList.DBFind(True, FinancialEntityList.DBFindEnum.general_GroupID, FinancialEntity.EntityGroupEnum.Inventory)
+            ResList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory)
 
             Dim ResListNoLocation1 As New ArrayList
             Dim ordersListNoLoc1 As New PreorderList
             Dim preordNoLoc1 As New Preorder
 
-            ordersListNoLoc1.DBFind(True, PreorderList.DBFindEnum.general_ID, 0)
+            ordersListNoLoc1.DBFind(True, PreorderList.DBFindEnum.AllUnposted, 0)
             For Each preordNoLoc1 In ordersListNoLoc1
                 FinancialEntity = ResList.Find(preordNoLoc1.OrderEntityID)
                 If FinancialEntity.Location1 = "" Then
@@ -406,7 +406,7 @@ Partial Module modReports
     Public Sub RunINVProductInvoiceReport(ByVal Destination As ViewPrintEnum, ByVal InvoiceID As Integer, ByVal Customer As FinancialEntity, ByVal Customers As FinancialEntityList, ByVal dtStart As Date, ByVal dtEnd As Date, ByVal ViewCredits As CreditView, ByVal CollectView As CollectView, ByVal IndigentView As IndigentView, ByVal VendingView As VendingView)
         Dim rptINVCustomerProductInvoice As New rptINVCustomerProductInvoice
         Dim ProductList As New ProductList
-        ProductList.DBFind(True, ProductList.DBFindEnum.general_Active, 0)
+        ProductList.DBFind(True, ProductList.DBFindEnum.AllActiveProducts, 0)
         Dim InvoiceList As New TransactionList
         Dim UnpaidList As New TransactionList
         Dim CustomerName As String
@@ -414,8 +414,8 @@ Partial Module modReports
         Dim ResidentList As New FinancialEntityList
 
         If InvoiceID > 0 Then
-            UnpaidList.DBFind(True, TransactionList.DBFindEnum.general_ID, InvoiceID)  'get this invoice
-            Customers.DBFind(True, FinancialEntityList.DBFindEnum.general_ID, UnpaidList(0).PrimaryEntityID)  'get the customer that has this invoice
+            UnpaidList.DBFind(True, TransactionList.DBFindEnum.TransactionByID, InvoiceID)  'get this invoice
+            Customers.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, UnpaidList(0).PrimaryEntityID)  'get the customer that has this invoice
             Customer = Customers(0)
             CustomerName = Customer.DisplayName
             SubTitle = "Invoice Reference: " & CStr(UnpaidList(0).Reference) & "   Dated: " & UnpaidList(0).DatePosted.ToShortDateString
@@ -423,14 +423,14 @@ Partial Module modReports
             UnpaidList = modReports.GetInvoicesForPeriodReports(Customer, Customers, dtStart, dtEnd, ViewCredits, CollectView, IndigentView, CustomerName, VendingView)
             SubTitle = "Invoices " & dtStart.ToShortDateString & " to " & dtEnd.ToShortDateString
         End If
-        ResidentList.DBFind(True, FinancialEntityList.DBFindEnum.general_GroupID, FinancialEntity.EntityGroupEnum.Resident, True)
+        ResidentList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident, True)
         UnpaidList.CopyInto(InvoiceList.BaseDataset, "InventoryID IN " & ResidentList.BuildEntityIDListString, DataViewRowState.CurrentRows)
 
         ' PiecePricing keeps the report's own default when the customer is Nothing or has no
         ' detail record.
         If Customer IsNot Nothing Then
             Dim detailList As New CustomerDetailList()
-            detailList.DBFind(CustomerDetailList.DBFindEnum.general_EntityID, Customer.EntityID)
+            detailList.DBFind(CustomerDetailList.DBFindEnum.ByEntityID, Customer.EntityID)
             If detailList.Count > 0 Then
                 Dim detail As CustomerDetail = detailList(0)
                 rptINVCustomerProductInvoice.PiecePricing = detail.BulkProductReportUnits
@@ -456,7 +456,7 @@ Partial Module modReports
         Dim rptINVCustomerItemPrice As New rptINVSingleItemPrice
 
         Dim CustomerList As New FinancialEntityList
-        CustomerList.DBFind(True, FinancialEntityList.DBFindEnum.CustomerwithPrices, FinancialEntity.EntityGroupEnum.Customer)
+        CustomerList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Customer)
         CustomerList.ActivateFilter("", "Name ASC", DataViewRowState.CurrentRows)
 
         rptINVCustomerItemPrice.Customers = CustomerList
@@ -476,7 +476,7 @@ Partial Module modReports
         ' The upper bound is midnight after dtEnd, so the whole end day is covered. For example,
         ' dtEnd 3/5 14:30 becomes "3/6" and then 3/6 00:00. The string round trip drops the time
         ' and parses back under the same culture.
-        TransList.DBFind(HandheldTransactionList.DBFindEnum.general_ID, 0, dtStart, CDate(dtEnd.AddDays(1).ToShortDateString))
+        TransList.DBFind(HandheldTransactionList.DBFindEnum.ByID, 0, dtStart, CDate(dtEnd.AddDays(1).ToShortDateString))
         ' Rows are ordered by handheld code, then receipt number, before the report gets them.
         TransList.ActivateFilter("", "HandheldCode ASC, ReceiptNumber ASC", DataViewRowState.CurrentRows)
         ' An empty range shows nothing and gives no message.

@@ -39,11 +39,11 @@ Partial Module modReports
             Dim entlInventory As New FinancialEntityList
 
             If InvoiceID > 0 Then
-                tlInvoice.DBFind(True, TransactionList.DBFindEnum.dbfTransactionID, InvoiceID)
+                tlInvoice.DBFind(True, TransactionList.DBFindEnum.TransactionByID, InvoiceID)
                 ' Customers must not be Nothing on this path. Because it is the caller's object,
                 ' what DBFind does to it is visible to the caller. Reassigning Customer below is
                 ' not, since the parameter is ByVal.
-                Customers.DBFind(True, FinancialEntityList.DBFindEnum.dbfFinancialEntitysID, tlInvoice(0).PrimaryEntityID)
+                Customers.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, tlInvoice(0).PrimaryEntityID)
 
                 Customer = Customers(0)
                 strEntityName = Customer.DisplayName
@@ -53,7 +53,7 @@ Partial Module modReports
                 strSubTitle = "Invoices " & dtStart.ToShortDateString & " to " & dtEnd.ToShortDateString
             End If
 
-            entlInventory.DBFind(True, FinancialEntityList.DBFindEnum.dbfFinancialEntityGroupID, FinancialEntity.EntityGroupEnum.Inventory, True)
+            entlInventory.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory, True)
 
             ' Keeps only invoice rows whose InventoryID is one of the Inventory-group entity IDs,
             ' so rows from any other location are dropped.
@@ -90,7 +90,7 @@ Partial Module modReports
             Dim entlInventory As New FinancialEntityList
 
             If InvoiceID > 0 Then
-                tlInvoice.DBFind(True, TransactionList.DBFindEnum.dbfTransactionID, InvoiceID)
+                tlInvoice.DBFind(True, TransactionList.DBFindEnum.TransactionByID, InvoiceID)
 
                 ' Both parameters are made non-Nothing before DBFind and Customers(0) are used. A
                 ' new object created here is local, because the parameters are ByVal.
@@ -104,7 +104,7 @@ Partial Module modReports
                     Customer = New FinancialEntity
                 End If
 
-                Customers.DBFind(True, FinancialEntityList.DBFindEnum.dbfFinancialEntitysID, tlInvoice(0).PrimaryEntityID)
+                Customers.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, tlInvoice(0).PrimaryEntityID)
 
                 Customer = Customers(0)
                 strEntityName = Customer.DisplayName
@@ -114,7 +114,7 @@ Partial Module modReports
                 strSubTitle = "Invoices " & dtStart.ToShortDateString & " to " & dtEnd.ToShortDateString
             End If
 
-            entlInventory.DBFind(True, FinancialEntityList.DBFindEnum.dbfFinancialEntityGroupID, FinancialEntity.EntityGroupEnum.Inventory, True)
+            entlInventory.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory, True)
 
             tlInvoice.CopyInto(tlSalesInvoices.BaseDataset, "InventoryID IN " & entlInventory.BuildEntityIDListString)
 
@@ -147,12 +147,12 @@ Partial Module modReports
             Dim idlInvoice As New InvoiceDetailList
             Dim filResidents As New FinancialEntityList
 
-            ilInvoices.DBFind(InvoiceList.DBFindEnum.dbfInvoiceID, InvoiceTrans.InvoiceID)
+            ilInvoices.DBFind(InvoiceList.DBFindEnum.ByInvoiceID, InvoiceTrans.InvoiceID)
             inv = ilInvoices(0)
 
-            idlInvoice.DBFind(True, InvoiceDetailList.DBFindEnum.dbfTransactionID, inv.InvoiceID)
+            idlInvoice.DBFind(True, InvoiceDetailList.DBFindEnum.ByInvoiceID, inv.InvoiceID)
 
-            filResidents.DBFind(True, FinancialEntityList.DBFindEnum.dbfInvoiceID, inv.InvoiceID)
+            filResidents.DBFind(True, FinancialEntityList.DBFindEnum.WithOrdersOnInvoice, inv.InvoiceID)
 
             Dim strFilter As String
             Dim strSort As String = "Location1 ASC, Location2 ASC, Location3 ASC, Location4 ASC, LastName ASC, FirstName ASC"
@@ -194,10 +194,10 @@ Partial Module modReports
 
         Public Sub RunINVCustResReceipt(ReceiptMessage As String, Destination As modPrinting.ViewPrintEnum, Invoice As Transaction, ResidentSSN As String, Copies As Integer, Picklist As Integer, IsBlindReceipt As Boolean, PrinterName As String, CustomerEntityID As Integer, AltPicklistOnly As Boolean)
 
-            ' The alt-picklist-only report accepts only the MACustomer format.
-            ' MACustomerWithReceiptCustomMessage is rejected here, even though the report case
+            ' The alt-picklist-only report accepts only the ExtendedLaser format.
+            ' EpsonDotMatrix is rejected here, even though the report case
             ' below handles both.
-            If (AltPicklistOnly = True) And (libLockdown.Globals.GlobalSettings.UserOptions.INVResidentReceiptFormat <> MACustomer) Then
+            If (AltPicklistOnly = True) And (libLockdown.Globals.GlobalSettings.UserOptions.INVResidentReceiptFormat <> InventoryReceiptFormats.InventoryReceiptTypes.ExtendedLaser) Then
                 Call MsgBoxLog("Resident Receipts Alt Picklist Only report does not support the current inventory receipt format.", ErrorMsgType.PopupError, "", "Invalid Inventory Receipt Format ")
                 Exit Sub
             End If
@@ -220,14 +220,14 @@ Partial Module modReports
 
                 Dim I As Integer = 0
 
-                entilCustomer.DBFind(True, FinancialEntityList.DBFindEnum.dbfFinancialEntitysID, Invoice.PrimaryEntityID)
+                entilCustomer.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Invoice.PrimaryEntityID)
                 finCustomer = entilCustomer(0)
 
                 CustDet = finCustomer.GetCustomerDetail
 
                 ' Every row of the customer's price list data set is one picklist. One report is
                 ' produced per matching row.
-                ds = plAlt.DBLoadDS(ProductPriceList.DBLoadEnum.dbfPriceListID, CustDet.PriceListID)
+                ds = plAlt.DBLoadDS(ProductPriceList.DBLoadEnum.PickListsByPricelistID, CustDet.PriceListID)
 
                 For Each row In ds.Tables(0).Rows
                     ' A negative Picklist means all picklists. Otherwise only rows whose PickList
@@ -242,11 +242,11 @@ Partial Module modReports
                         End If
 
                         Select Case libLockdown.Globals.GlobalSettings.UserOptions.INVResidentReceiptFormat
-                            Case ReceiptEntryInstructions, EasyPick
+                            Case InventoryReceiptFormats.InventoryReceiptTypes.StandardTractor, InventoryReceiptFormats.InventoryReceiptTypes.EasyPickTractor
                                 Dim rpt As New rptINVCustResReceipt
                                 rpt.ResidentSSN = ResidentSSN
 
-                                If libLockdown.Globals.GlobalSettings.UserOptions.INVResidentReceiptFormat = EasyPick Then
+                                If libLockdown.Globals.GlobalSettings.UserOptions.INVResidentReceiptFormat = InventoryReceiptFormats.InventoryReceiptTypes.EasyPickTractor Then
                                     rpt.EasyPickLayout = True
                                 Else
                                     rpt.StandardPickStockLocations = True
@@ -278,7 +278,7 @@ Partial Module modReports
 
                                 Call ShowReport(Destination, rpt, False, False, libLockdown.Globals.GlobalSettings.UserOptions.ReceiptPrinterName)
 
-                            Case MACustomer, MACustomerWithReceiptCustomMessage
+                            Case InventoryReceiptFormats.InventoryReceiptTypes.ExtendedLaser, InventoryReceiptFormats.InventoryReceiptTypes.EpsonDotMatrix
                                 Dim TargetPrinterName As String = ""
                                 Dim rpt As New rptINVCustResReceiptMA
                                 rpt.UseForeignReceiptData = CustDet.UseForeignReceiptData
@@ -329,7 +329,7 @@ Partial Module modReports
                             ' The continuous two-part form is fixed to Letter paper with zero
                             ' margins except a 0.5 left margin. It ignores the PrinterName
                             ' argument.
-                            Case TwoPartForm
+                            Case InventoryReceiptFormats.InventoryReceiptTypes.ContinuousLetter
                                 Dim rpt As New rptINVCustResReceiptMA
                                 rpt.UseForeignReceiptData = CustDet.UseForeignReceiptData
                                 rpt.ResidentSSN = ResidentSSN
@@ -360,7 +360,7 @@ Partial Module modReports
                             ' PDK continuous output never goes through ShowReport. It is run and
                             ' sent to the Tally printer whatever Destination is, so there is no
                             ' preview.
-                            Case PDKContinuous
+                            Case InventoryReceiptFormats.InventoryReceiptTypes.TallyGenicomLetter
                                 Dim rpt As New rptINVCustResReceiptMA
                                 rpt.UseForeignReceiptData = CustDet.UseForeignReceiptData
                                 rpt.ResidentSSN = ResidentSSN
@@ -431,15 +431,15 @@ Partial Module modReports
             Dim custCustomerDetails As CustomerDetail
 
             If InvoiceID > 0 Then
-                tlSalesInvoices.DBFind(True, TransactionList.DBFindEnum.dbfTransactionID, InvoiceID)
+                tlSalesInvoices.DBFind(True, TransactionList.DBFindEnum.TransactionByID, InvoiceID)
 
-                entilCustomer.DBFind(True, FinancialEntityList.DBFindEnum.dbfFinancialEntitysID, tlSalesInvoices(0).PrimaryEntityID)
+                entilCustomer.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, tlSalesInvoices(0).PrimaryEntityID)
                 finCustomer = entilCustomer(0)
                 strEntityName = finCustomer.DisplayName
 
                 custCustomerDetails = finCustomer.GetCustomerDetail()
 
-                PriceListData = pplPriceList.DBLoadDS(ProductPriceList.DBLoadEnum.dbfPriceListID, custCustomerDetails.PriceListID)
+                PriceListData = pplPriceList.DBLoadDS(ProductPriceList.DBLoadEnum.PickListsByPricelistID, custCustomerDetails.PriceListID)
                 strSubTitle = "Invoice Reference: " & tlSalesInvoices(0).Reference & "   Dated: " & tlSalesInvoices(0).DatePosted.ToShortDateString
 
                 rptCustResPicklist.Invoices = tlSalesInvoices
@@ -455,9 +455,9 @@ Partial Module modReports
             ' at least one row remains.
             If Not (Customer Is Nothing) Then
                 custCustomerDetails = Customer.GetCustomerDetail()
-                PriceListData = pplPriceList.DBLoadDS(ProductPriceList.DBLoadEnum.dbfPriceListID, custCustomerDetails.PriceListID)
+                PriceListData = pplPriceList.DBLoadDS(ProductPriceList.DBLoadEnum.PickListsByPricelistID, custCustomerDetails.PriceListID)
                 tlInvoice.DBFindInvoices(True, dtStart, dtEnd, Customer.EntityID, IndigentView, CollectView, ViewCredits, VendingView)
-                entlInventory.DBFind(True, FinancialEntityList.DBFindEnum.dbfFinancialEntityGroupID, FinancialEntity.EntityGroupEnum.Inventory, True)
+                entlInventory.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory, True)
                 tlInvoice.CopyInto(tlSalesInvoices.BaseDataset, "InventoryID IN " & entlInventory.BuildEntityIDListString)
                 strEntityName = Customer.DisplayName
                 strSubTitle = "All Invoices from " & dtStart.ToShortDateString & " to " & dtEnd.ToShortDateString
@@ -482,7 +482,7 @@ Partial Module modReports
             Dim rpt As New rptINVCustomerOrders
 
             If Customers.Count < 1 Then
-                Call Customers.DBFind(True, FinancialEntityList.DBFindEnum.dbfFinancialEntityGroupID, FinancialEntity.EntityGroupEnum.Customer)
+                Call Customers.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Customer)
             End If
 
             Call Customers.ActivateFilter("", "Name ASC")
@@ -514,20 +514,20 @@ Partial Module modReports
             alAccounts = Product.LoadAccounts(InventoryLocation.EntityID)
 
             accountIncome = alAccounts.Find(AccountType, InventoryLocation, Nothing, Product.ProductID)
-            accountReturnedGoods = alAccounts.Find(AccountList.AccountType.dbfInventoryByProduct, InventoryLocation, Nothing, Product.ProductID)
+            accountReturnedGoods = alAccounts.Find(AccountList.AccountType.INVENTORY_QTY_ADJUSTMENTS, InventoryLocation, Nothing, Product.ProductID)
 
             ' The returned-goods lookup runs on the same jlJournal and only when the AccountType
             ' account exists. Without that account no journal lookup is made at all.
             If Not accountIncome Is Nothing Then
-                jlJournal.DBFind(True, JournalList.DBFindEnum.dbfAccountID, accountIncome.AccountID)
+                jlJournal.DBFind(True, JournalList.DBFindEnum.ByAccountID, accountIncome.AccountID)
                 If Not accountReturnedGoods Is Nothing Then
-                    jlJournal.DBFind(False, JournalList.DBFindEnum.dbfAccountID, accountReturnedGoods.AccountID)
+                    jlJournal.DBFind(False, JournalList.DBFindEnum.ByAccountID, accountReturnedGoods.AccountID)
                 End If
             End If
 
             ' Product sales are loaded across all locations, then narrowed to this location. They
             ' are ordered newest first, with TransactionID breaking ties within a date.
-            tlTrans.DBFind(TransactionList.DBFindEnum.dbfProductSales, Product.ProductID, 0, dtStart, dtEnd)
+            tlTrans.DBFind(TransactionList.DBFindEnum.ByProductID_ALL, Product.ProductID, 0, dtStart, dtEnd)
             tlTrans.ActivateFilter("InventoryID = " & InventoryLocation.InventoryID, "DatePosted DESC, TransactionID DESC")
 
             Dim rptInvTrans As New rptINVTransExtra
@@ -616,7 +616,7 @@ Partial Module modReports
 
             ' Product sales always span every Inventory-group location, independent of any
             ' location the caller had in mind.
-            filInventoryLocations.DBFind(True, FinancialEntityList.DBFindEnum.dbfFinancialEntityGroupID, FinancialEntity.EntityGroupEnum.Inventory, True)
+            filInventoryLocations.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory, True)
 
             plProducts = GetInventoryProductList(List, Sort, filInventoryLocations)
 

@@ -21,7 +21,7 @@ Partial Module modReports
             If x.Length > 0 Then
                 ' The full local user list is read only after the service returned rows, so an
                 ' empty or failed fetch costs no database query.
-                tmpUsers.DBFind(UserList.DBFindEnum.All, 0)
+                tmpUsers.DBFind(UserList.DBFindEnum.AllUsers, 0)
                 Dim rptVisitors As New rptVisitors
                 rptVisitors.Visitors = x
                 rptVisitors.Users = tmpUsers
@@ -81,7 +81,7 @@ Partial Module modReports
         x = GlobalSettings.GetVisitationLogService.GetVisitsFromVisitorByDate(GlobalSettings.UserOptions.VisitationLogToken(""), GlobalSettings.UserOptions.CreditCardSiteCode(""), Visitor, StartDate, EndDate, WSTokenManager.GetServiceAnswerComponents(Of libLockdown.VisitationLogService.AnswerComponents)(GetCreds))
         If x IsNot Nothing Then
             If x.Length > 0 Then
-                tmpUsers.DBFind(UserList.DBFindEnum.All, 0)
+                tmpUsers.DBFind(UserList.DBFindEnum.AllUsers, 0)
                 Dim rptAllVisits As New rptAllVisits
                 rptAllVisits.Visits = x
                 rptAllVisits.Users = tmpUsers
@@ -177,7 +177,7 @@ Partial Module modReports
         x = GlobalSettings.GetVisitationLogService.GetVisitsOverriddenByUser(GlobalSettings.UserOptions.VisitationLogToken(""), GlobalSettings.UserOptions.CreditCardSiteCode(""), 0, StartDate, EndDate, WSTokenManager.GetServiceAnswerComponents(Of libLockdown.VisitationLogService.AnswerComponents)(GetCreds))
         If x IsNot Nothing Then
             If x.Length > 0 Then
-                tmpUsers.DBFind(UserList.DBFindEnum.All, 0)
+                tmpUsers.DBFind(UserList.DBFindEnum.AllUsers, 0)
                 Dim rptOverriddenVisits As New rptOverriddenVisits
                 rptOverriddenVisits.Visits = x
                 rptOverriddenVisits.Users = tmpUsers
@@ -204,7 +204,7 @@ Partial Module modReports
             If x.Length > 0 Then
                 ' Unlike the per-user visitors and visits reports, this per-user report passes the
                 ' full user list, not the selected User.
-                tmpUsers.DBFind(UserList.DBFindEnum.All, 0)
+                tmpUsers.DBFind(UserList.DBFindEnum.AllUsers, 0)
 
                 Dim rptOverriddenVisits As New rptOverriddenVisits
                 rptOverriddenVisits.Visits = x
@@ -231,7 +231,7 @@ Partial Module modReports
         x = GlobalSettings.GetVisitationLogService.GetVisitsSignedOutByUser(GlobalSettings.UserOptions.VisitationLogToken(""), GlobalSettings.UserOptions.CreditCardSiteCode(""), 0, StartDate, EndDate, WSTokenManager.GetServiceAnswerComponents(Of libLockdown.VisitationLogService.AnswerComponents)(GetCreds))
         If x IsNot Nothing Then
             If x.Length > 0 Then
-                tmpUsers.DBFind(UserList.DBFindEnum.All, 0)
+                tmpUsers.DBFind(UserList.DBFindEnum.AllUsers, 0)
 
                 Dim rptVisitSignOuts As New rptVisitSignOuts
                 rptVisitSignOuts.Visits = x
@@ -257,7 +257,7 @@ Partial Module modReports
         x = GlobalSettings.GetVisitationLogService.GetVisitsSignedOutByUser(GlobalSettings.UserOptions.VisitationLogToken(""), GlobalSettings.UserOptions.CreditCardSiteCode(""), User.UserID, StartDate, EndDate, WSTokenManager.GetServiceAnswerComponents(Of libLockdown.VisitationLogService.AnswerComponents)(GetCreds))
         If x IsNot Nothing Then
             If x.Length > 0 Then
-                tmpUsers.DBFind(UserList.DBFindEnum.All, 0)
+                tmpUsers.DBFind(UserList.DBFindEnum.AllUsers, 0)
 
                 Dim rptVisitSignOuts As New rptVisitSignOuts
                 rptVisitSignOuts.Visits = x
@@ -294,7 +294,7 @@ Partial Module modReports
         EntityVisits = GlobalSettings.GetVisitationLogService.GetInmateVisitsByUser(GlobalSettings.UserOptions.VisitationLogToken(""), GlobalSettings.UserOptions.CreditCardSiteCode(""), User.UserID, StartDate, EndDate, OnlyActive, WSTokenManager.GetServiceAnswerComponents(Of libLockdown.VisitationLogService.AnswerComponents)(GetCreds))
         If Visits IsNot Nothing Then
             If Visits.Length > 0 Then
-                tmpUsers.DBFind(UserList.DBFindEnum.All, 0)
+                tmpUsers.DBFind(UserList.DBFindEnum.AllUsers, 0)
                 For Each tmpEntity In EntityVisits
                     ' Each entity visit adds one quoted GUID, repeats included. For two entity
                     ' visits with GUIDs A and B, the finished string is ('E','A','B'), where E is
@@ -305,7 +305,7 @@ Partial Module modReports
                 ' The finished list, parentheses included, is the filter value for the
                 ' ByEntityGUID lookup, so the closing parenthesis must be appended before this
                 ' call.
-                tmpEntityList.DBFind(True, FinancialEntityList.DBFindEnum.ByEntityGUID, EntityGUIDString, 0, 0)
+                tmpEntityList.DBFind(True, FinancialEntityList.DBFindEnum.ByGUID, EntityGUIDString, 0, 0)
                 Dim rptInmateVisits As New rptAllInmateVisits
                 rptInmateVisits.Visits = Visits
                 rptInmateVisits.Users = tmpUsers
@@ -336,12 +336,12 @@ Partial Module modReports
         EntityVisits = GlobalSettings.GetVisitationLogService.GetInmateVisitsByFacility(GlobalSettings.UserOptions.VisitationLogToken(""), GlobalSettings.UserOptions.CreditCardSiteCode(""), StartDate, EndDate, OnlyActive, WSTokenManager.GetServiceAnswerComponents(Of libLockdown.VisitationLogService.AnswerComponents)(GetCreds))
         If Visits IsNot Nothing Then
             If Visits.Length > 0 Then
-                tmpUsers.DBFind(UserList.DBFindEnum.All, 0)
+                tmpUsers.DBFind(UserList.DBFindEnum.AllUsers, 0)
                 For Each tmpEntity In EntityVisits
                     EntityGUIDString = EntityGUIDString & ",'" & tmpEntity.EntityGUID.ToString & "'"
                 Next
                 EntityGUIDString = EntityGUIDString & ")"
-                tmpEntityList.DBFind(True, FinancialEntityList.DBFindEnum.ByEntityGUID, EntityGUIDString, 0, 0)
+                tmpEntityList.DBFind(True, FinancialEntityList.DBFindEnum.ByGUID, EntityGUIDString, 0, 0)
                 Dim rptInmateVisits As New rptAllInmateVisits
                 rptInmateVisits.Visits = Visits
                 rptInmateVisits.Users = tmpUsers
@@ -373,12 +373,12 @@ Partial Module modReports
         EntityVisits = GlobalSettings.GetVisitationLogService.GetInmateVisitsByVisitorID(GlobalSettings.UserOptions.VisitationLogToken(""), GlobalSettings.UserOptions.CreditCardSiteCode(""), Visitor.VisitorID, StartDate, EndDate, OnlyActive, WSTokenManager.GetServiceAnswerComponents(Of libLockdown.VisitationLogService.AnswerComponents)(GetCreds))
         If Visits IsNot Nothing Then
             If Visits.Length > 0 Then
-                tmpUsers.DBFind(UserList.DBFindEnum.All, 0)
+                tmpUsers.DBFind(UserList.DBFindEnum.AllUsers, 0)
                 For Each tmpEntity In EntityVisits
                     EntityGUIDString = EntityGUIDString & ",'" & tmpEntity.EntityGUID.ToString & "'"
                 Next
                 EntityGUIDString = EntityGUIDString & ")"
-                tmpEntityList.DBFind(True, FinancialEntityList.DBFindEnum.ByEntityGUID, EntityGUIDString, 0, 0)
+                tmpEntityList.DBFind(True, FinancialEntityList.DBFindEnum.ByGUID, EntityGUIDString, 0, 0)
                 Dim rptInmateVisits As New rptAllInmateVisits
                 rptInmateVisits.Visits = Visits
                 rptInmateVisits.Users = tmpUsers

@@ -176,15 +176,15 @@ Partial Module modReports
         Report.Products = InventoryProducts
         Report.StartDate = dtStart
         Report.EndDate = dtEnd
-        Products.DBFind(True)
-        InventoryProductList_ProductsReceved.DBFind(True, InventoryDetailList.DBFindEnum.ByTransactionDate, InventoryDetail.InventoryDetailType.Purchase, dtStart, dtEnd)
-        InventoryProductList_ProductsR.DBFind(True, InventoryDetailList.DBFindEnum.ByTransactionDate, InventoryDetail.InventoryDetailType.CountException, dtStart, dtEnd)
+        Products.DBFind(True, InventoryProductList.DBFindEnum.All, Nothing)
+        InventoryProductList_ProductsReceved.DBFind(True, InventoryDetailList.DBFindEnum.ByType, InventoryDetail.InventoryDetailType.InventoryReceipt, dtStart, dtEnd)
+        InventoryProductList_ProductsR.DBFind(True, InventoryDetailList.DBFindEnum.ByType, InventoryDetail.InventoryDetailType.InventoryAdjustmentCount, dtStart, dtEnd)
         ' Lost and damage rows go into AdjustedReceived, and reversal rows go into ProductsC
         ' below. Both calls use the same find mode and only the value list differs.
-        InventoryProductList_AdjustedReceived.DBFindV2(True, InventoryDetailList.DBFindEnum.ByTransactionDateAndSecondTable, 3, dtStart, dtEnd, LostdammageCommand) 'Only show lost & Damage
-        InventoryProductList_VendorReturns.DBFind(True, InventoryDetailList.DBFindEnum.ByTransactionDate, InventoryDetail.InventoryDetailType.ReturnedToVendor, dtStart, dtEnd)
-        InventoryProductList_ProductsC.DBFindV2(True, InventoryDetailList.DBFindEnum.ByTransactionDateAndSecondTable, 3, dtStart, dtEnd, ReversalCommand) ' show all that are tied to a reversal application
-        InventoryProductList_ProductsSold.DBFind(True, InventoryDetailList.DBFindEnum.ByTransactionDate, InventoryDetail.InventoryDetailType.ProductSale, dtStart, dtEnd)
+        InventoryProductList_AdjustedReceived.DBFindV2(True, InventoryDetailList.DBFindEnum.ByTypeAndTransactionAddTypeNoVoids, 3, dtStart, dtEnd, LostdammageCommand) 'Only show lost & Damage
+        InventoryProductList_VendorReturns.DBFind(True, InventoryDetailList.DBFindEnum.ByType, InventoryDetail.InventoryDetailType.InventoryAdjustmenVendorReturn, dtStart, dtEnd)
+        InventoryProductList_ProductsC.DBFindV2(True, InventoryDetailList.DBFindEnum.ByTypeAndTransactionAddTypeNoVoids, 3, dtStart, dtEnd, ReversalCommand) ' show all that are tied to a reversal application
+        InventoryProductList_ProductsSold.DBFind(True, InventoryDetailList.DBFindEnum.ByType, InventoryDetail.InventoryDetailType.InventorySale, dtStart, dtEnd)
         Report.InventoryProducts = Products
         Report.InventoryProductsReceived = InventoryProductList_ProductsReceved
         Report.InventoryProductsAdjustedC = InventoryProductList_ProductsC
@@ -235,7 +235,7 @@ Partial Module modReports
     Public Sub RunVendingLocationsReport(Destination As ViewPrintEnum, VendLocationID As Integer)
         'exports all the products from a given vending location.
         Dim VendList As New VendingLocationList
-        VendList.DBFind(True, VendingLocationList.DBFindEnum.ByVendLocationID, VendLocationID)
+        VendList.DBFind(True, VendingLocationList.DBFindEnum.ByVendingLocationID, VendLocationID)
 
         ' Requires VendLocationID to match a location, because the first row is taken without
         ' checking the count.
@@ -245,7 +245,7 @@ Partial Module modReports
         Dim VendDetails As VendingLocationDetailList = ThisLocation.DetailList
         Dim ProductList As New ProductList
         ' Loads only the products named in this location's detail rows.
-        ProductList.DBFind(True, ProductList.DBFindEnum.ByVendLocationID, VendDetails.BuildList)
+        ProductList.DBFind(True, ProductList.DBFindEnum.ProductIDList, VendDetails.BuildList(VendingLocationDetailList.BuildListEnum.Products))
 
         Dim r As New rptVendingLocations
         r.Title = "Vending Machine Products"
@@ -284,7 +284,7 @@ Partial Module modReports
         End If
 
         Dim ForfeitureResidents As New FinancialEntityList
-        ForfeitureResidents.DBFind(True, FinancialEntityList.DBFindEnum.BySubID, Transactions.BuildPrimaryEntityIDList)
+        ForfeitureResidents.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, Transactions.BuildPrimaryEntityIDList)
 
         'Filter residents list
         ForfeitureResidents.ActivateFilter("IsActive = 1")

@@ -28,7 +28,7 @@ Partial Module modReports
     Private Function BankAccountsFor(ByVal BankAccountID As Integer) As BankAccountList
         If BankAccountID = 0 Then Return Nothing
         Dim Banks As New BankAccountList
-        Banks.DBFind(BankAccountList.DBFindEnum.BankAccountID, BankAccountID)
+        Banks.DBFind(BankAccountList.DBFindEnum.ByID, BankAccountID)
         Return Banks
     End Function
 
@@ -74,7 +74,7 @@ Partial Module modReports
     ''' <summary>A text box showing dollars formats them as MoneyFormat does: thousands and negatives per the user's options.</summary>
     Public Sub FormatTextBoxAsCurrency(ByVal Box As GrapeCity.ActiveReports.SectionReportModel.TextBox)
         Dim Amount As String = If(GlobalSettings.UserOptions.CommaInThousands, "$#,##0.00", "$0.00")
-        Box.OutputFormat = Amount & ";" & If(GlobalSettings.UserOptions.NegativeNumberFormat = UserOptions.MoneyFormatEnum.Parens, "(" & Amount & ")", "-" & Amount)
+        Box.OutputFormat = Amount & ";" & If(GlobalSettings.UserOptions.NegativeNumberFormat = libLockdown.UserOptions.MoneyFormatEnum.ParenthesizedNegatives, "(" & Amount & ")", "-" & Amount)
     End Sub
 
     ''' <summary>Filled shapes take the colour, outlined ones its outline; lines stay black.</summary>
@@ -125,6 +125,15 @@ Partial Module modReports
         ShowTitled(Destination, Report, Title, PeriodSubTitle(StartDate, EndDate, BankAccountID))
     End Sub
 
+    ''' <summary>The checks written to one resident or fund in the period.</summary>
+    Public Sub RunCheckReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Entity As FinancialEntity, ByVal StartDate As Date, ByVal EndDate As Date, ByVal BankAccountID As Integer)
+        Dim Report As New rptChecksRegister With {.BankAccountID = BankAccountID, .StartDate = StartDate, .EndDate = EndDate}
+        Dim Checks As TransactionList = FindTransactions(TransactionList.DBFindEnum.AllChecks, StartDate, EndDate, BankAccountID)
+        Checks.ActivateFilter("PrimaryEntityID = " & Entity.EntityID, "", DataViewRowState.CurrentRows)
+        Report.Transactions = Checks
+        ShowTitled(Destination, Report, "Checks", Entity.DisplayNameID & vbCrLf & PeriodSubTitle(StartDate, EndDate, BankAccountID))
+    End Sub
+
     Public Sub RunCurrentOutstandingCheckReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date, ByVal ReportType As CheckReportType, ByVal BankAccountID As Integer)
         Dim Report As New rptCurrentChecksOutstanding With {.StartDate = StartDate, .EndDate = EndDate}
         Report.Transactions = FindTransactions(TransactionList.DBFindEnum.UnclearedChecksNoVoids, StartDate, EndDate, BankAccountID)
@@ -140,8 +149,8 @@ Partial Module modReports
         For Each Check As Transaction In Checks
             Payees.DBFind(False, FinancialEntityList.DBFindEnum.EntityID, Check.PrimaryEntityID)
         Next
-        Contacts.DBFind(ContactList.DBFindEnum.EntityList, Payees)
-        Details.DBFind(Checks, TransactionDetailList.DBFindListEnum.FindByTransactionID)
+        Contacts.DBFind(ContactList.DBFindEnum.EntityIDList, Payees)
+        Details.DBFind(Checks, TransactionDetailList.DBFindListEnum.ByTransactionID)
         Report.PrimaryEntities = Payees
         Report.Contacts = Contacts
         Report.TransactionDetails = Details
@@ -214,6 +223,15 @@ Partial Module modReports
         ShowTitled(Destination, Report, "Money Counts", PeriodSubTitle(StartDate, EndDate, BankAccountID))
     End Sub
 
+    ''' <summary>The money counts that one bank deposit took in.</summary>
+    Public Sub RunMoneyCountsForDepositReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Deposit As Transaction)
+        Dim Report As New rptMoneyCounts With {.ShowTotals = True}
+        Dim Counts As New TransactionList
+        Counts.DBFind(True, TransactionList.DBFindEnum.MoneyCountsForDepositID, Deposit.TransactionID)
+        Report.Transactions = Counts
+        ShowTitled(Destination, Report, "Money Counts For Deposit " & Deposit.TransactionID, TransactionSubtitle(Deposit.DatePosted, Deposit.DatePosted))
+    End Sub
+
     Public Sub RunCashDrawerTotalsReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date, ByVal BankAccountID As Integer, ByVal CashDrawers As Long())
         Dim Report As New rptCashDrawerTotals With {.StartDate = StartDate, .EndDate = EndDate}
         Dim Drawers As New CashDrawerList
@@ -253,7 +271,7 @@ Partial Module modReports
         Dim Funds As New FinancialEntityList
         Funds.DBFind(True, FinancialEntityList.DBFindEnum.SiteFunds, 0)
         Dim Accounts As New AccountList
-        Accounts.DBFind(True, AccountList.DBFindEnum.FindByAccountType, AccountList.AccountType.Liability)
+        Accounts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.LIAB_RESIDENT_BALANCES)
         Report.Accounts = Accounts
         Report.Funds = Funds
         ShowTitled(Destination, Report, "Fund Summary", PeriodSubTitle(StartDate, EndDate, BankAccountID))
@@ -262,7 +280,7 @@ Partial Module modReports
     Public Sub RunResidentSummaryReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date, ByVal BankAccountID As Integer)
         Dim Report As New rptResidentSummary With {.StartDate = StartDate, .SinceDate = EndDate, .UseStartDate = True, .UseSinceDate = True, .BankAccountID = BankAccountID}
         Dim Accounts As New AccountList
-        Accounts.DBFind(True, AccountList.DBFindEnum.FindByAccountType, AccountList.AccountType.Liability)
+        Accounts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.LIAB_RESIDENT_BALANCES)
         Report.Accounts = Accounts
         ShowTitled(Destination, Report, "Resident Summary", PeriodSubTitle(StartDate, EndDate, BankAccountID))
     End Sub
@@ -325,7 +343,7 @@ Partial Module modReports
 
     Private Sub RunBalanceSheet(ByVal Destination As modPrinting.ViewPrintEnum, ByVal EndDate As Date, ByVal BankAccountID As Integer, ByVal ShowSubAccounts As Boolean)
         Dim Accounts As New AccountList
-        Accounts.DBFind(True, AccountList.DBFindEnum.eAllAccounts, 0, True)
+        Accounts.DBFind(True, AccountList.DBFindEnum.All, 0, True)
         Dim Report As New rptBalanceSheet With {.SinceDate = EndDate, .UseSinceDate = True, .ShowSubAccounts = ShowSubAccounts}
         Report.Accounts = Accounts
         ShowTitled(Destination, Report, If(ShowSubAccounts, "Balance Sheet With Sub Accounts", "Balance Sheet"), "Balances on " & EndDate.ToShortDateString & GetReportBankAccountSubtitle(BankAccountID))
@@ -689,7 +707,7 @@ Partial Module modReports
         Dim Assignments As New RestrictionAssignmentList
         Assignments.DBFind(RestrictionAssignmentList.DBFindEnum.ByEntityAll, Resident.EntityID)
         Dim Restrictions As New RestrictionList
-        Restrictions.DBFind(RestrictionList.DBFindEnum.FindAll, 0)
+        Restrictions.DBFind(RestrictionList.DBFindEnum.All, 0)
         Dim Users As New UserList
         Users.DBFind(UserList.DBFindEnum.AllUsers, 0)
         Dim Report As New rptResRestrictHist With {.Resident = Resident, .Users = Users, .Restrictions = Restrictions}
@@ -934,7 +952,7 @@ Partial Module modReports
             MsgBox("Could not find any visits that have been created for the selected date range.", MsgBoxStyle.OkOnly, "No Visits")
         Else
             Dim Users As New libLockdown.UserList
-            Users.DBFind(UserList.DBFindEnum.All, 0)
+            Users.DBFind(UserList.DBFindEnum.AllUsers, 0)
             Dim Residents As New libLockdown.FinancialEntityList
             Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Inmate.EntityID)
             Dim Report As New rptAllInmateVisits With {.Visits = Visits, .Users = Users, .InmateVisits = EntityVisits, .Residents = Residents}

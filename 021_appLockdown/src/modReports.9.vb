@@ -59,7 +59,7 @@ Partial Module modReports
 
     Private Function InventoryLocationsAll() As FinancialEntityList
         Dim Locations As New FinancialEntityList
-        Locations.DBFind(True, FinancialEntityList.DBFindEnum.dbfFinancialEntityGroupID, FinancialEntity.EntityGroupEnum.Inventory, True)
+        Locations.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory, True)
         Return Locations
     End Function
 
@@ -144,7 +144,7 @@ Partial Module modReports
     Public Sub RunINVCustomerSalesSummaryRpt(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Customers As FinancialEntityList, ByVal StartDate As Date, ByVal EndDate As Date, ByVal ShowCOGS As Boolean)
         Dim Report As New rptINVCustomerSales With {.SinceDate = StartDate, .EndDate = EndDate, .ShowCOGS = ShowCOGS}
         Dim Accounts As New AccountList
-        Accounts.DBFind(True, AccountList.DBFindEnum.FindByAccountType, AccountList.AccountType.Liability)
+        Accounts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.LIAB_RESIDENT_BALANCES)
         Report.Accounts = Accounts
         Report.Customers = Customers
         Report.Transactions = CustomerInvoices(Customers, StartDate, EndDate)
@@ -183,9 +183,9 @@ Partial Module modReports
         Dim SubTitle As String
         Dim Invoices As New TransactionList
         If InvoiceID > 0 Then
-            Invoices.DBFind(True, TransactionList.DBFindEnum.general_ID, InvoiceID)
+            Invoices.DBFind(True, TransactionList.DBFindEnum.TransactionByID, InvoiceID)
             Dim InvoiceCustomers As New FinancialEntityList
-            InvoiceCustomers.DBFind(True, FinancialEntityList.DBFindEnum.general_ID, Invoices(0).PrimaryEntityID)
+            InvoiceCustomers.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Invoices(0).PrimaryEntityID)
             CustomerName = InvoiceCustomers(0).DisplayName
             SubTitle = "Invoice Reference: " & Invoices(0).CustomerInvoiceReference & "   Dated: " & Invoices(0).DatePosted.ToShortDateString
         Else
@@ -250,7 +250,7 @@ Partial Module modReports
     ''' <summary>Prints one customer invoice.</summary>
     Public Sub RunINVCustomerInvoiceReport(ByVal Destination As ViewPrintEnum, ByVal Invoice As Transaction)
         Dim Report As New rptINVCustomerInvoice
-        Report.Invoices.DBFind(True, TransactionList.DBFindEnum.general_ID, Invoice.TransactionID)
+        Report.Invoices.DBFind(True, TransactionList.DBFindEnum.TransactionByID, Invoice.TransactionID)
         ShowTitled(Destination, Report, "Invoice #" & Invoice.CustomerInvoiceReference, "Dated " & Invoice.DatePosted.ToShortDateString)
     End Sub
 
@@ -261,7 +261,7 @@ Partial Module modReports
 
     Private Function InvoiceReference(ByVal TransactionID As Integer) As String
         Dim Invoices As New TransactionList
-        Invoices.DBFind(True, TransactionList.DBFindEnum.general_ID, TransactionID)
+        Invoices.DBFind(True, TransactionList.DBFindEnum.TransactionByID, TransactionID)
         Return If(Invoices.Count > 0, Invoices(0).CustomerInvoiceReference, TransactionID.ToString)
     End Function
 
@@ -283,7 +283,7 @@ Partial Module modReports
     ''' <summary>The back orders one invoice left, by inventory location.</summary>
     Public Sub RunInvoiceBackOrderReport(ByVal Destination As ViewPrintEnum, ByVal TransactionID As Integer)
         Dim Invoices As New TransactionList
-        Invoices.DBFind(True, TransactionList.DBFindEnum.general_ID, TransactionID)
+        Invoices.DBFind(True, TransactionList.DBFindEnum.TransactionByID, TransactionID)
         If Invoices.Count = 0 Then Exit Sub
         ShowTitled(Destination, New rptBackOrders With {.Transaction = Invoices(0), .InventoryLocations = InventoryLocationsAll()}, "Back Orders", "Invoice #" & Invoices(0).CustomerInvoiceReference)
     End Sub

@@ -15,13 +15,13 @@ Partial Module modReports
         Dim GSiteFunds As FinancialEntityList = Globals.GlobalSettings.SiteFunds
 
         GSiteFunds.CopyInto(SiteFunds.BaseDataset)
-        SiteFunds.DBFind(False, FinancialEntityList.DBFindEnum.Archived, 2, 1)
+        SiteFunds.DBFind(False, FinancialEntityList.DBFindEnum.EntityGroupAndSubGroup, 2, 1)
 
         Dim CDList As CashDrawerList = Globals.GlobalSettings.CashDrawerCache
 
         Dim AccountEntityIDs As New List(Of Integer)
         Dim Accounts As New libLockdown.AccountList
-        Accounts.DBFind(True, AccountList.DBFindEnum.AccountsByAccountType, AccountList.AccountType.DailyBalance)
+        Accounts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.LIAB_RESIDENT_BALANCES)
 
         For Each a As libLockdown.Account In Accounts
             AccountEntityIDs.Add(a.EntityID)
@@ -32,7 +32,7 @@ Partial Module modReports
         Dim DailyBalanceEntityList As New libLockdown.FinancialEntityList
 
         For Each EntityID As String In DailyBalanceIDs
-            DailyBalanceEntityList.DBFind(False, FinancialEntityList.DBFindEnum.CrossProduct, EntityID)
+            DailyBalanceEntityList.DBFind(False, FinancialEntityList.DBFindEnum.EntityID, EntityID)
         Next
 
 
@@ -43,12 +43,12 @@ Partial Module modReports
         Dim UD As New TransactionList
         ' Together these six finds supply the daily balance account transactions and the deposit,
         ' release, open and zeroed-balance warrant transactions for the range.
-        TL.DBFind(False, TransactionList.DBFindEnum.CNPTallyReportAccountTrans, AccountList.AccountType.DailyBalance, 0L, StartDate, EndDate)
-        TL.DBFind(False, TransactionList.DBFindEnum.CNPTallyReportTrans, Transaction.TransactionType.BVDeposit, 0L, StartDate, EndDate)
-        TL.DBFind(False, TransactionList.DBFindEnum.CNPTallyReportTrans, Transaction.TransactionType.BVRelease, 0L, StartDate, EndDate)
-        TL.DBFind(False, TransactionList.DBFindEnum.CNPTallyReportTrans, Transaction.TransactionType.BVOpen, 0L, StartDate, EndDate)
-        TL.DBFind(False, TransactionList.DBFindEnum.CNPTallyReportTrans, Transaction.TransactionType.ZerodBalanceWarrantAuto, 0L, StartDate, EndDate)
-        TL.DBFind(False, TransactionList.DBFindEnum.CNPTallyReportTrans, Transaction.TransactionType.ZerodBalanceWarrantManual, 0L, StartDate, EndDate)
+        TL.DBFind(False, TransactionList.DBFindEnum.CNPTallyReportAccountTrans, AccountList.AccountType.LIAB_RESIDENT_BALANCES, 0L, StartDate, EndDate)
+        TL.DBFind(False, TransactionList.DBFindEnum.TransactionsByTypeEntityDate, Transaction.TransactionType.BVDeposit, 0L, StartDate, EndDate)
+        TL.DBFind(False, TransactionList.DBFindEnum.TransactionsByTypeEntityDate, Transaction.TransactionType.ResidentRelease, 0L, StartDate, EndDate)
+        TL.DBFind(False, TransactionList.DBFindEnum.TransactionsByTypeEntityDate, Transaction.TransactionType.OpenEntity, 0L, StartDate, EndDate)
+        TL.DBFind(False, TransactionList.DBFindEnum.TransactionsByTypeEntityDate, Transaction.TransactionType.ZerodBalanceWarrantAuto, 0L, StartDate, EndDate)
+        TL.DBFind(False, TransactionList.DBFindEnum.TransactionsByTypeEntityDate, Transaction.TransactionType.ZerodBalanceWarrantManual, 0L, StartDate, EndDate)
 
         '.. include the phone card revenue, as phone cards were added via Subscriber
         Dim phoneCardInvoices As New InvoiceList
@@ -96,7 +96,7 @@ Partial Module modReports
                         ' that only when the original has the lower ID. The row is read, reduced
                         ' by the void amount and then written back, so the change lands in the
                         ' list.
-                        Dim itrValue = ol.FindIndex(Function(ByVal feeTrans As TransactionsByCategoryReportData) feeTrans.TransactionID = t.OrigTransactionID AndAlso feeTrans.ToInmate = TransactionsByCategoryType.Navigation)
+                        Dim itrValue = ol.FindIndex(Function(ByVal feeTrans As TransactionsByCategoryReportData) feeTrans.TransactionID = t.OrigTransactionID AndAlso feeTrans.ToInmate = TransactionsByCategoryType.FromInmate)
                         Dim transCategory = ol(itrValue)
                         transCategory.Amount -= t.WriteAmount
                         ol(itrValue) = transCategory
@@ -117,7 +117,7 @@ Partial Module modReports
                         End If
                     End If
 
-                    If t.Type = Transaction.TransactionType.BVOpen AndAlso t.ParentTransactionID > 0 Then
+                    If t.Type = Transaction.TransactionType.OpenEntity AndAlso t.ParentTransactionID > 0 Then
                         ' We currently do not log any information about BV Opens.
                         Continue For
                     End If
@@ -170,20 +170,20 @@ Partial Module modReports
                                 EventLogEntry(GetType(modReports), "Couldn't find fund " + t.TransactionID.ToString, EventLogType.Warning)
                                 If t.PrimaryEntityID = residentIndex Then
                                     transactionsByCategory.TransactionName = String.Concat(t.SecondaryEntity.Name, " ", displayType)
-                                    If t.SecondaryEntity.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Facility Then transactionsByCategory.TransactionName = String.Concat("Resident ", displayType)
-                                    transactionsByCategory.ToInmate = TransactionsByCategoryType.Navigation
+                                    If t.SecondaryEntity.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Resident Then transactionsByCategory.TransactionName = String.Concat("Resident ", displayType)
+                                    transactionsByCategory.ToInmate = TransactionsByCategoryType.FromInmate
                                 Else
                                     transactionsByCategory.TransactionName = String.Concat(t.PrimaryEntity.Name, " ", displayType)
-                                    If t.PrimaryEntity.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Facility Then transactionsByCategory.TransactionName = String.Concat("Resident ", displayType)
-                                    transactionsByCategory.ToInmate = TransactionsByCategoryType.Facility
+                                    If t.PrimaryEntity.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Resident Then transactionsByCategory.TransactionName = String.Concat("Resident ", displayType)
+                                    transactionsByCategory.ToInmate = TransactionsByCategoryType.ToInmate
                                 End If
                                 EventLogEntry(GetType(modReports), String.Concat("Couldn't find fund ", t.TransactionID, vbCrLf, transactionsByCategory.TransactionName), EventLogType.Warning)
                             Else
                                 transactionsByCategory.TransactionName = String.Concat(fund.Name, " ", displayType)
                                 If t.PrimaryEntityID = residentIndex Then
-                                    transactionsByCategory.ToInmate = TransactionsByCategoryType.Navigation
+                                    transactionsByCategory.ToInmate = TransactionsByCategoryType.FromInmate
                                 Else
-                                    transactionsByCategory.ToInmate = TransactionsByCategoryType.Facility
+                                    transactionsByCategory.ToInmate = TransactionsByCategoryType.ToInmate
                                 End If
                             End If
                         End If
@@ -192,17 +192,17 @@ Partial Module modReports
                         ' category were set there.
                         If StatusTransactionTypes.Contains(t.Type) Then
                             transactionsByCategory.TransactionName = displayType
-                            transactionsByCategory.ToInmate = TransactionsByCategoryType.StatusTransaction
+                            transactionsByCategory.ToInmate = TransactionsByCategoryType.Neither
                         End If
 
                         ' Runs last, so a cash drawer name and category win over both earlier
                         ' blocks.
                         If CashTransactionTypes.Contains(t.Type) Then
-                            transactionsByCategory.TransactionName = String.Concat(CDList.Find(CashDrawerList.FindEnum.CashDrawerID, t.CashDrawerID).Name, " ", displayType)
+                            transactionsByCategory.TransactionName = String.Concat(CDList.Find(CashDrawerList.FindEnum.ByID, t.CashDrawerID).Name, " ", displayType)
                             If t.Type = Transaction.TransactionType.COCash OrElse t.Type = Transaction.TransactionType.COCheck OrElse t.Type = Transaction.TransactionType.COMoney_Order OrElse t.Type = Transaction.TransactionType.DriverCashExport OrElse t.Type = Transaction.TransactionType.DriverFundMoneyOrder Then
-                                transactionsByCategory.ToInmate = TransactionsByCategoryType.Navigation
+                                transactionsByCategory.ToInmate = TransactionsByCategoryType.FromInmate
                             Else
-                                transactionsByCategory.ToInmate = TransactionsByCategoryType.Facility
+                                transactionsByCategory.ToInmate = TransactionsByCategoryType.ToInmate
                             End If
                         End If
                         Dim t2 As Transaction = t
@@ -218,7 +218,7 @@ Partial Module modReports
                         If Not UserDictionary.ContainsKey(t.UserID) Then
                             If t.UserID > 0 Then
                                 Dim user As New UserList
-                                user.DBFind(libLockdown.UserList.DBFindEnum.UserIDs, t.UserID)
+                                user.DBFind(libLockdown.UserList.DBFindEnum.ByUserID, t.UserID)
                                 If user.Count > 0 Then
                                     UserDictionary.Add(t.UserID, user(0).DisplayName)
                                 End If
@@ -238,8 +238,8 @@ Partial Module modReports
                         ' Drops zero-amount rows unless they are status transactions. Of the zero
                         ' rows that get through, deposits, opens and automatic zeroed-balance
                         ' warrants are kept only when ShowZeroDollarOpensAndReleases is set.
-                        If Not (transactionsByCategory.Amount = 0 AndAlso transactionsByCategory.ToInmate <> TransactionsByCategoryType.StatusTransaction) Then
-                            If Not (Not ShowZeroDollarOpensAndReleases AndAlso (transactionsByCategory.TransactionType = libLockdown.Transaction.TransactionType.BVDeposit OrElse transactionsByCategory.TransactionType = libLockdown.Transaction.TransactionType.BVOpen OrElse transactionsByCategory.TransactionType = libLockdown.Transaction.TransactionType.ZerodBalanceWarrantAuto) AndAlso transactionsByCategory.Amount = 0) Then
+                        If Not (transactionsByCategory.Amount = 0 AndAlso transactionsByCategory.ToInmate <> TransactionsByCategoryType.Neither) Then
+                            If Not (Not ShowZeroDollarOpensAndReleases AndAlso (transactionsByCategory.TransactionType = libLockdown.Transaction.TransactionType.BVDeposit OrElse transactionsByCategory.TransactionType = libLockdown.Transaction.TransactionType.OpenEntity OrElse transactionsByCategory.TransactionType = libLockdown.Transaction.TransactionType.ZerodBalanceWarrantAuto) AndAlso transactionsByCategory.Amount = 0) Then
                                 ol.Add(transactionsByCategory)
 
                                 '..if and we are transfering to another daily balance account (for a warrant)... add a negative amount to the same category.
@@ -251,10 +251,10 @@ Partial Module modReports
                                     ' Both flags must hold, meaning primary and secondary are each
                                     ' facility-group entities. Only then is a mirror row added.
                                     Dim BothEntitiesAreFacilities As Boolean = t.PrimaryEntity IsNot Nothing AndAlso
-                                                                                t.PrimaryEntity.EntityGroup = FinancialEntity.EntityGroupEnum.Facility
+                                                                                t.PrimaryEntity.EntityGroup = FinancialEntity.EntityGroupEnum.Resident
 
                                     Dim SecondaryEntityIsFacility As Boolean = t.SecondaryEntity IsNot Nothing AndAlso
-                                                                                t.SecondaryEntity.EntityGroup = FinancialEntity.EntityGroupEnum.Facility
+                                                                                t.SecondaryEntity.EntityGroup = FinancialEntity.EntityGroupEnum.Resident
 
                                     Dim isWarrantTransfer As Boolean = BothEntitiesAreFacilities AndAlso SecondaryEntityIsFacility
 
@@ -267,7 +267,7 @@ Partial Module modReports
                                         transactionsByCategory.ResidentID = If(BookingIdSelected, t.SecondaryEntity.BookingID, t.SecondaryEntity.ResidentIDString)
                                         transactionsByCategory.ResidentName = t.SecondaryEntity.Name
                                         transactionsByCategory.ResidentLocation = t.SecondaryEntity.DisplayLocation
-                                        transactionsByCategory.ToInmate = TransactionsByCategoryType.Facility
+                                        transactionsByCategory.ToInmate = TransactionsByCategoryType.ToInmate
                                         ol.Add(transactionsByCategory)
                                     End If
                                 End If
@@ -308,7 +308,7 @@ Partial Module modReports
         accountChanges.LoadChangesByAccountID(Globals.GlobalSettings.Database, False, 0, 0)
 
         ' Output order follows this filter, by booking ID or by SSN prefix and then SSN.
-        residentList.DBFind(True, FinancialEntityList.DBFindEnum.EntitiesOfGroupType, FinancialEntity.EntityGroupEnum.Facility)
+        residentList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident)
         If BookingIdSelected Then
             residentList.ActivateFilter(String.Empty, "BookingID")
         Else
@@ -317,9 +317,9 @@ Partial Module modReports
         For Each R As libLockdown.FinancialEntity In residentList
             Console.WriteLine(R.DisplayNameID)
         Next
-        dailyBalanceAccountList.DBFind(True, AccountList.DBFindEnum.AccountsByAccountType, "2000")
+        dailyBalanceAccountList.DBFind(True, AccountList.DBFindEnum.AllByType, "2000")
         Dim debts As New AccountList
-        debts.DBFind(True, AccountList.DBFindEnum.AccountsByAccountType, AccountList.AccountType.ResidentDebit)
+        debts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.ASSET_RESIDENT_DEBT)
 
         ' Maps each entity to the type of its earliest matching transaction written at or after
         ' MaxDayDate(EndDate). Hashtable.Add throws if one entity returns two rows with the same
@@ -339,7 +339,7 @@ Partial Module modReports
                     If calculateTransactionsForPeriod Then
                         If (transactionsInRange(CInt(R.EntityID)) = Transaction.TransactionType.BVDeposit Or transactionsInRange(CInt(R.EntityID)) = Transaction.TransactionType.BVWDraw) Then
                             drrd.Active = "Yes"
-                        ElseIf (transactionsInRange(CInt(R.EntityID)) = Transaction.TransactionType.BVOpen Or transactionsInRange(CInt(R.EntityID)) = Transaction.TransactionType.BVRelease) Then
+                        ElseIf (transactionsInRange(CInt(R.EntityID)) = Transaction.TransactionType.OpenEntity Or transactionsInRange(CInt(R.EntityID)) = Transaction.TransactionType.ResidentRelease) Then
                             drrd.Active = "No"
                         Else
                             drrd.Active = "No"
@@ -392,26 +392,26 @@ Partial Module modReports
                     bChanged = True
 
                     Select Case A.SubAccountKey
-                        Case Is = AccountList.SubAccountType.SubAccountA
+                        Case Is = libLockdown.ResidentBalanceType.ResidentBalanceTypeEnum.Main
                             sBal += newBal
                             pBal += newBal
-                        Case Is = AccountList.SubAccountType.SubAccountB
+                        Case Is = libLockdown.ResidentBalanceType.ResidentBalanceTypeEnum.Savings
                             voluntary += newBal
                             If Globals.GlobalSettings.UserOptions.IndigentBalanceIncludeMandatorySavings Then
                                 pBal += newBal
                             End If
-                        Case Is = AccountList.SubAccountType.SubAccountE
+                        Case Is = libLockdown.ResidentBalanceType.ResidentBalanceTypeEnum.SavingsSecondary
                             savings += newBal
                             If Globals.GlobalSettings.UserOptions.IndigentBalanceIncludeVoluntarySavings Then
                                 pBal += newBal
                             End If
-                        Case Is = AccountList.SubAccountType.SubAccountF
+                        Case Is = libLockdown.ResidentBalanceType.ResidentBalanceTypeEnum.SavingsMedical
                             If Not Globals.GlobalSettings.UserOptions.ReplaceVolSavingsWithMedSavingsOnReports Then
                                 voluntary += newBal
                             ElseIf Globals.GlobalSettings.UserOptions.ReplaceVolSavingsWithMedSavingsOnReports Then
                                 savings += newBal
                             End If
-                        Case Is = AccountList.SubAccountType.SubAccountC
+                        Case Is = libLockdown.ResidentBalanceType.ResidentBalanceTypeEnum.Held
                             hardship += newBal
                     End Select
                 Next

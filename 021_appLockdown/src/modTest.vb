@@ -64,7 +64,7 @@ Module modTest
 			Else
 				_Resident = _Residents.Item(0)
 				ResidentIDString = _Resident.DisplayName
-				Preorders.DBFind(True, PreorderList.DBFindEnum.SalePreorders, _Resident.EntityID)
+				Preorders.DBFind(True, PreorderList.DBFindEnum.EntityUnposted, _Resident.EntityID)
 				If Preorders.Count > 0 Then
 					Match = True
 				Else
@@ -84,7 +84,7 @@ Module modTest
 
 							If QuantityInt > 0 Then
 
-								Dim Product As Product = Globals.GlobalSettings.SiteProducts.Find(ProductList.FindEnum.ProductOrderDisplay, OrderNum)
+								Dim Product As Product = Globals.GlobalSettings.SiteProducts.Find(ProductList.FindEnum.ByOrderCode, OrderNum)
 
 								If Product Is Nothing Then
 								Else
@@ -156,7 +156,7 @@ Module modTest
 
 		' Numeric IDs are tried as an account ID first; the mask search runs only if that finds
 		' nothing or the ID is not numeric, and only when advanced scan search is on.
-		If IsNumeric(sID) Then _Residents.DBFind(True, FinancialEntityList.DBFindEnum.FindScanResidentByNumericAccountID, sID)
+		If IsNumeric(sID) Then _Residents.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDNumericPortion, sID)
 		If Not IsNumeric(sID) Or _Residents.Count < 1 Then
 			If Globals.GlobalSettings.UserOptions.ResidentAdvancedScanSearch Then
 				If sID.Length < 9 Then
@@ -179,7 +179,7 @@ Module modTest
 					MatchMask.Insert(0, "%", 1)
 					MatchMask.Append("%"c, 1)
 				End If
-				_Residents.DBFind(True, FinancialEntityList.DBFindEnum.FindScanResidentByNumericString, MatchMask.ToString)
+				_Residents.DBFind(True, FinancialEntityList.DBFindEnum.SSNAdvanced, MatchMask.ToString)
 			End If
 		End If
 	End Sub

@@ -124,7 +124,7 @@ Module modWait
         End If
 
         If Not _WaitEntity Is Nothing Then
-            Wait(_PostingRestrictionOverride) = _WaitEntity
+            Wait.Entity(_PostingRestrictionOverride) = _WaitEntity
             DoProgress = True
         End If
 

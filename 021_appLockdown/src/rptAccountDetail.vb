@@ -82,12 +82,12 @@ Public Class rptAccountDetail
         Me.PageSettings.Orientation = GrapeCity.ActiveReports.Document.Section.PageOrientation.Landscape
         Me.PageSettings.Margins = New GrapeCity.ActiveReports.Document.Section.Margins(0.5, 0.5, 0.5, 0.5)
         ' This sort order sets the order of the fund groups.
-        _Funds.DBFind(True, FinancialEntityList.DBFindEnum.dbEntByClassCode_1, FinancialEntity.EntityGroupEnum.AccountsPayable, True)
+        _Funds.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.SiteFund, True)
         Me._Funds.ActivateFilter("", "Name ASC", DataViewRowState.CurrentRows)
         _FundEnumerator = _Funds.GetEnumerator()
         ' All users are loaded so each row can find its user by ID. Rows with no matching user
         ' show "Unknown".
-        _Users.DBFind(UserList.DBFindEnum.dbAllUsers, 0)
+        _Users.DBFind(UserList.DBFindEnum.AllUsers, 0)
     End Sub
 
     Private Sub PageHeader_Format(sender As Object, e As EventArgs) Handles PageHeader.Format
@@ -118,7 +118,7 @@ Public Class rptAccountDetail
         End If
         ' Entity names must be loaded before any detail row looks up primary or secondary
         ' accounts.
-        _AllEntities.DBFind(True, FinancialEntityList.DBFindEnum.dbAllEntities, 0)
+        _AllEntities.DBFind(True, FinancialEntityList.DBFindEnum.All, 0)
     End Sub
 
     Private Sub Detail_Format(sender As Object, e As EventArgs) Handles Detail.Format
@@ -207,7 +207,7 @@ Public Class rptAccountDetail
                 _LastFundProcessed = True
             End If
             If Not _LastFundProcessed Then
-                _Transactions.DBFind(True, TransactionList.DBFindEnum.dbFinancialEntity_2_List, _Fund.EntityID, 0, _StartDate, _EndDate, -1, -1, Me._BankAccounts)
+                _Transactions.DBFind(True, TransactionList.DBFindEnum.ByEntityID_ALL, _Fund.EntityID, 0, _StartDate, _EndDate, -1, -1, Me._BankAccounts)
                 _TransactionEnumerator = _Transactions.GetEnumerator()
             End If
         End If
@@ -227,7 +227,7 @@ Public Class rptAccountDetail
             While Not bFound And Not _LastFundProcessed
                 If _FundEnumerator.MoveNext Then
                     _Fund = _FundEnumerator.Current
-                    _Transactions.DBFind(True, TransactionList.DBFindEnum.dbFinancialEntity_2_List, _Fund.EntityID, 0, _StartDate, _EndDate, -1, -1, Me._BankAccounts)
+                    _Transactions.DBFind(True, TransactionList.DBFindEnum.ByEntityID_ALL, _Fund.EntityID, 0, _StartDate, _EndDate, -1, -1, Me._BankAccounts)
                     If _Transactions.Count > 0 Then
                         _TransactionEnumerator = _Transactions.GetEnumerator()
                         ' Count > 0 ensures this MoveNext lands on a row.

@@ -894,7 +894,7 @@ Public Class rptAccountForfeitures
         End If
 
         ' ID and SSN print only for individuals. Other accounts show the name alone.
-        If _tempResidents(0).EntityGroup = FinancialEntity.EntityGroupEnum.Individual Then
+        If _tempResidents(0).EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then
             'resident located
             lblID.Text = _tempResidents(0).ResidentIDString
             lblSSN.Text = _tempResidents(0).SocialSecurityID
@@ -907,7 +907,7 @@ Public Class rptAccountForfeitures
         lblName.Text = _tempResidents(0).Name
 
         clist = New ContactList()
-        clist.DBFind(ContactList.DBFindEnum.EntityId, _tempResidents(0).EntityID, Contact.ContactType.HomeAddress)
+        clist.DBFind(ContactList.DBFindEnum.ByEntityIDAndType, _tempResidents(0).EntityID, Contact.ContactType.Primary)
         If clist.Count > 0 Then
             pContact = clist(0)
             lblAddress.Text = pContact.DisplayHomeAddress
@@ -918,7 +918,7 @@ Public Class rptAccountForfeitures
 
         If _IsResidentOnly Then
             'if resident only set to boolean
-            If _tempResidents(0).EntityGroup <> FinancialEntity.EntityGroupEnum.Individual Then
+            If _tempResidents(0).EntityGroup <> FinancialEntity.EntityGroupEnum.Resident Then
                 ' In resident-only mode, rows whose counterparty is not an individual are hidden.
                 Me.Detail.Visible = False 'only print resident accounts
             Else
@@ -977,7 +977,7 @@ Public Class rptAccountForfeitures
                     If Not _ForfeitureIDTransactions.ContainsKey(_Transaction.Detail.ForfeitureID) Then
                         'Find all forfeitures involving the bill
                         Dim oforfeiture As New TransactionDetailList
-                        oforfeiture.DBFind(True, TransactionDetailList.DBFindEnum.ForfeitureID, _Transaction.Detail.ForfeitureID)
+                        oforfeiture.DBFind(True, TransactionDetailList.DBFindEnum.ByForfeitureID, _Transaction.Detail.ForfeitureID)
                         _ForfeitureIDTransactions.Add(_Transaction.Detail.ForfeitureID, oforfeiture.BuildTransactionIDList)
                     End If
 

@@ -117,7 +117,7 @@ Public Class rptAccountForfeituresNotDisbursed
             lblAmount.Text = MoneyFormat(_Transaction.WriteAmount)
             ' The list is reloaded for every row, and index 0 is read next, so a resident with no
             ' match fails here.
-            _tempResidents.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntitiesWithResidentID, _Transaction.PrimaryEntityID)
+            _tempResidents.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityID, _Transaction.PrimaryEntityID)
             lblID.Text = _tempResidents(0).ResidentIDString
             lblName.Text = _tempResidents(0).Name
         End If

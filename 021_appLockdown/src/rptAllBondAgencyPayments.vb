@@ -161,7 +161,7 @@ Public Class rptAllBondAgencyPayments
 
             'If we are not on the No Checks group.
             If _CurrentCheckNum > 0 Then
-                _Transactions.DBFind(True, TransactionList.DBFindEnum.Check, _CurrentCheckNum)
+                _Transactions.DBFind(True, TransactionList.DBFindEnum.CheckByNumber, _CurrentCheckNum)
                 ' The group header and the check total both take their values from the first
                 ' transaction found for this check.
                 _Transaction = _Transactions(0)

@@ -852,7 +852,7 @@ Public Class rptAllTRIPDebts
                 _CurrentTransaction = _TransactionEnumerator.Current
                 ' The detail row is matched by transaction ID among this resident's details, not
                 ' only among those filtered to the current debt number.
-                _CurrentDetail = _CurrentResDetails.Find(TransactionDetailList.FindEnum.iTransactionID, _CurrentTransaction.TransactionID)
+                _CurrentDetail = _CurrentResDetails.Find(TransactionDetailList.FindEnum.ByTransactionID, _CurrentTransaction.TransactionID)
             Else
                 ' This debt number has no more certifications. The next fetch picks up the
                 ' resident's next debt number.

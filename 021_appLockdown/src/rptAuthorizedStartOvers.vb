@@ -33,7 +33,7 @@ Public Class rptAuthorizedStartOvers
 
             ' All users are loaded once here, so each detail row can look up its authorizing user
             ' in memory.
-            _Users.DBFind(UserList.DBFindEnum.dbAll, 0)
+            _Users.DBFind(UserList.DBFindEnum.AllUsers, 0)
         End Set
     End Property
 
@@ -821,7 +821,7 @@ Public Class rptAuthorizedStartOvers
 
         If _Order IsNot Nothing AndAlso Me.Detail.Visible Then
             ' A start-over user ID that matches no loaded user leaves the authorizer column blank.
-            _User = _Users.Find(UserList.FindEnum.byID, _Order.StartOverUserID)
+            _User = _Users.Find(UserList.FindEnum.UserID, _Order.StartOverUserID)
 
             ' The receipt number printed is the CustomerEntityID.
             lblReceiptNumber.Text = CStr(_Order.CustomerEntityID)

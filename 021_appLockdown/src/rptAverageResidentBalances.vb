@@ -155,7 +155,7 @@ Partial Public Class rptAverageResidentBalances
             'Get Average Balance
             'Get Average Deposit
             Dim oTransactionList As New TransactionList()
-            oTransactionList.DBFind(True, TransactionList.DBFindEnum.eClrAccountID, _CurrentEntity.EntityID, Nothing, Nothing, StartDate, EndDate)
+            oTransactionList.DBFind(True, TransactionList.DBFindEnum.ByEntityID_ALL, _CurrentEntity.EntityID, Nothing, Nothing, StartDate, EndDate)
             Dim lAvgDeposits As Int64 = oTransactionList.AvgClrAmount
             Dim lAvgBalance As Int64 = oAccount.GetAverageDailyBalance(StartDate, EndDate.Date)
             ' Both ends of the period count, so opening on the 1st and ending on the 3rd gives 3

@@ -36,12 +36,12 @@ Public Class rptBackOrders
             ' take every transaction in the same period, and fall back to the single transaction
             ' when that finds nothing.
             If _Transaction.DatePosted < Globals.GlobalSettings.UserOptions.Version5UpgradeDate Then
-                Me._InventoryDetails.DBFind(True, InventoryDetailList.DBFindEnum.Transaction,
+                Me._InventoryDetails.DBFind(True, InventoryDetailList.DBFindEnum.ByTransactionID,
                      _Transaction.TransactionID)
             Else
-                Me._InventoryDetails.DBFind(True, InventoryDetailList.DBFindEnum.TransactionsWithinSamePeriod,
+                Me._InventoryDetails.DBFind(True, InventoryDetailList.DBFindEnum.ResidentSaleDetailsByTransactionID,
                      _Transaction.TransactionID)
-                If _InventoryDetails.Count < 1 Then Me._InventoryDetails.DBFind(True, InventoryDetailList.DBFindEnum.Transaction,
+                If _InventoryDetails.Count < 1 Then Me._InventoryDetails.DBFind(True, InventoryDetailList.DBFindEnum.ByTransactionID,
                      _Transaction.TransactionID)
             End If
             _InventoryDetailEnumerator = _InventoryDetails.GetEnumerator
@@ -733,7 +733,7 @@ Public Class rptBackOrders
         ' InventoryLocations must be set before the report runs.
         If _InventoryDetailEnumerator.MoveNext Then
             _InventoryDetail = _InventoryDetailEnumerator.Current
-            Me._Products.DBFind(True, libLockdown.ProductList.DBFindEnum.ProductID, _InventoryDetail.ProductID)
+            Me._Products.DBFind(True, libLockdown.ProductList.DBFindEnum.ByProductID, _InventoryDetail.ProductID)
             ' This takes the first match and needs the lookup to return at least one product.
             Me._Product = Me._Products.Item(0)
 

@@ -75,7 +75,7 @@ Partial Public Class rptBalanceSheet
          Dim sSort As String
 
          ' Filter to display only the 1000, 1100, 1050, 2100 and 2000 accounts
-         sFilter = "AccountNumber = " & AccountList.AccountType.Cash_On_Hand & " OR AccountNumber = 1100 OR AccountNumber = " & AccountList.AccountType.Uncollected_Funds & " OR AccountNumber = 2100 OR AccountNumber = " & AccountList.AccountType.Due_To_Schools
+         sFilter = "AccountNumber = " & AccountList.AccountType.ASSET_BANK_ACCOUNT & " OR AccountNumber = 1100 OR AccountNumber = " & AccountList.AccountType.ASSET_CASH_IN_TRANSIT & " OR AccountNumber = 2100 OR AccountNumber = " & AccountList.AccountType.LIAB_RESIDENT_BALANCES
          ' The sort keys must follow the section nesting (ghType, ghAccount, ghSubAccount),
          ' because a group breaks whenever its field changes between consecutive rows.
          sSort = "Type ASC, AccountNumber ASC, SubAccountKey ASC, EntityID ASC"
@@ -141,12 +141,12 @@ Partial Public Class rptBalanceSheet
    Private Sub rptTransactions_ReportStart(sender As Object, e As EventArgs) Handles MyBase.ReportStart
 
       _iPageNumber = 0
-      BankAccounts.DBFind(BankAccountList.DBFindEnum.AllByName, 0, True)
-      CashDrawers.DBFind(CashDrawerList.DBFindEnum.AllByLocation, 0, True)
-      SiteFunds.DBFind(True, FinancialEntityList.DBFindEnum.GroupID, 2)
-      Vendors.DBFind(True, FinancialEntityList.DBFindEnum.GroupID, 3)
-      CustomerSites.DBFind(True, FinancialEntityList.DBFindEnum.GroupID, 5)
-      Products.DBFind(True, ProductList.DBFindEnum.BalanceSheetItemID, 0)
+      BankAccounts.DBFind(BankAccountList.DBFindEnum.All, 0, True)
+      CashDrawers.DBFind(CashDrawerList.DBFindEnum.All, 0, True)
+      SiteFunds.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, 2)
+      Vendors.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, 3)
+      CustomerSites.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, 5)
+      Products.DBFind(True, ProductList.DBFindEnum.All, 0)
 
 
       ' Load AccountChange Object
@@ -268,8 +268,8 @@ Partial Public Class rptBalanceSheet
          Me.Fields("AccountNumber").Value = _Account.AccountNumber
 
          Select Case _Account.AccountNumber
-            Case AccountList.AccountType.Cash_On_Hand, AccountList.AccountType.Uncollected_Funds,
-                  AccountList.AccountType.Commissary_Sales, AccountList.AccountType.Cash_Over_Short
+            Case AccountList.AccountType.ASSET_BANK_ACCOUNT, AccountList.AccountType.ASSET_CASH_IN_TRANSIT,
+                  AccountList.AccountType.ASSET_CASH_DRAWER, AccountList.AccountType.EXPENSE_CASH_OVERSHORT
 
                ' For these account numbers the sub-account group breaks on the bank account, so
                ' rows sharing a BankAccountID are totalled together whatever their SubAccountKey.
@@ -315,7 +315,7 @@ Partial Public Class rptBalanceSheet
 
          ' These accounts are totalled in the credit column; every other account number goes to
          ' the debit column.
-         Case AccountList.AccountType.Cash_On_Hand, AccountList.AccountType.Uncollected_Funds,
+         Case AccountList.AccountType.ASSET_BANK_ACCOUNT, AccountList.AccountType.ASSET_CASH_IN_TRANSIT,
             1100
             Return False
          Case Else

@@ -92,11 +92,11 @@ Public Class rptBankAnalysisDetails
     Private Sub PrepareTransactionData()
         ' Go through transactions that are voided, but that were voided after the Banking Date Range End Date
         For Each oTransaction As Transaction In _Transactions
-            If oTransaction.Qty = ThinClientServer.TransactionQty.Void AndAlso oTransaction.DateVoided > _EndDate Then
-                oTransaction.Qty = ThinClientServer.TransactionQty.Withdrawal
+            If oTransaction.Qty = TransactionCategory.ChecksWithdrawalsVoided AndAlso oTransaction.DateVoided > _EndDate Then
+                oTransaction.Qty = TransactionCategory.ChecksWithdrawalsProcessed
             End If
-            If oTransaction.Qty = ThinClientServer.TransactionQty.Adjustment AndAlso oTransaction.DateVoided > _EndDate Then
-                oTransaction.Qty = ThinClientServer.TransactionQty.Deposit
+            If oTransaction.Qty = TransactionCategory.DepositsCreditsVoided AndAlso oTransaction.DateVoided > _EndDate Then
+                oTransaction.Qty = TransactionCategory.DepositsCreditsProcessed
             End If
         Next
     End Sub
@@ -161,7 +161,7 @@ Public Class rptBankAnalysisDetails
         _AmountProcessed += _Transaction.WriteAmount
         _TotalAmountProcessed += _Transaction.WriteAmount
 
-        If _Transaction.Type = ThinClientServer.TransactionTypes.Order_Finish Then
+        If _Transaction.Type = Transaction.TransactionType.Check Then
             Me.lblNumber.Text = _Transaction.CheckNumber
         Else
             Me.lblNumber.Text = _Transaction.TransactionID
@@ -171,7 +171,7 @@ Public Class rptBankAnalysisDetails
         ' A PrimaryEntityID of zero or less has no entity and is shown as "CDC".
         If _Transaction.PrimaryEntityID > 0 Then
             Dim oEntity As FinancialEntity = _Entities.Find(_Transaction.PrimaryEntityID)
-            If oEntity.EntityGroup = FinancialEntity.EntityGroupEnum.INMATE Then
+            If oEntity.EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then
                 Me.txtFund.Text = "Inmate"
             Else
                 Me.txtFund.Text = oEntity.Name
@@ -181,13 +181,13 @@ Public Class rptBankAnalysisDetails
         End If
         Me.lblAmount.Text = _Transaction.WriteAmount
         Me.txtComment.Text = _Transaction.CommentOrig
-        ' Products from PersonalWithdrawalRequest up to, but not including, ZeroBalanceChargeCard,
-        ' and the matching PS_ range, also show the payee on a second line. This depends on the
-        ' order of the ProductIDs values.
-        If (_Transaction.ProductID >= ThinClientServer.ProductIDs.PersonalWithdrawalRequest AndAlso _
-            _Transaction.ProductID < ThinClientServer.ProductIDs.ZeroBalanceChargeCard) OrElse _
-            (_Transaction.ProductID >= ThinClientServer.ProductIDs.PS_PersonalWithdrawalRequest AndAlso _
-            _Transaction.ProductID < ThinClientServer.ProductIDs.PS_ZeroBalanceChargeCard) Then
+        ' Products from WithdrawalCheck up to, but not including, DebitRelease,
+        ' and the matching Void range, also show the payee on a second line. This depends on the
+        ' order of the BankAnalysisTypes values.
+        If (_Transaction.ProductID >= BankAnalysisTypes.WithdrawalCheck AndAlso _
+            _Transaction.ProductID < BankAnalysisTypes.DebitRelease) OrElse _
+            (_Transaction.ProductID >= BankAnalysisTypes.WithdrawalCheckVoid AndAlso _
+            _Transaction.ProductID < BankAnalysisTypes.DebitReleaseVoid) Then
             Me.txtComment.Text &= vbCrLf & _Transaction.PayableTo
         End If
 
@@ -227,57 +227,57 @@ Public Class rptBankAnalysisDetails
     ''' Adjustment.
     ''' </summary>
     Private Sub CategoryHeader_Format(sender As Object, e As EventArgs) Handles CategoryHeader.Format
-        If _Transaction.Qty = ThinClientServer.TransactionQty.Withdrawal Then
+        If _Transaction.Qty = TransactionCategory.ChecksWithdrawalsProcessed Then
             Me.lblCategory.Text = "Checks/Withdrawals Processed:"
-        ElseIf _Transaction.Qty = ThinClientServer.TransactionQty.Void Then
+        ElseIf _Transaction.Qty = TransactionCategory.ChecksWithdrawalsVoided Then
             Me.lblCategory.Text = "Checks/Withdrawals Voided:"
-        ElseIf _Transaction.Qty = ThinClientServer.TransactionQty.Deposit Then
+        ElseIf _Transaction.Qty = TransactionCategory.DepositsCreditsProcessed Then
             Me.lblCategory.Text = "Deposits/Credits Processed:"
-        ElseIf _Transaction.Qty = ThinClientServer.TransactionQty.Adjustment Then
+        ElseIf _Transaction.Qty = TransactionCategory.DepositsCreditsVoided Then
             Me.lblCategory.Text = "Deposits/Credits Voided:"
         End If
     End Sub
 
     ''' <summary>
-    ''' The PS_ products reuse the same captions. Because the group key is ProductID, they still
+    ''' The Void products reuse the same captions. Because the group key is ProductID, they still
     ''' form separate groups that carry the same heading.
     ''' </summary>
     Private Sub SubCategoryHeader_Format(sender As Object, e As EventArgs) Handles SubCategoryHeader.Format
-        If _Transaction.ProductID = ThinClientServer.ProductIDs.PersonalWithdrawalRequest Then
+        If _Transaction.ProductID = BankAnalysisTypes.WithdrawalCheck Then
             Me.lblSubCategory.Text = "Withdrawal - Check"
-        ElseIf _Transaction.ProductID = ThinClientServer.ProductIDs.ReceivableDisbursementRequest Then
+        ElseIf _Transaction.ProductID = BankAnalysisTypes.ReceivableDisbursementCheck Then
             Me.lblSubCategory.Text = "Receivable Disbursement Check"
-        ElseIf _Transaction.ProductID = ThinClientServer.ProductIDs.SalesCheckToCommissaryCheck Then
+        ElseIf _Transaction.ProductID = BankAnalysisTypes.CommissaryCheck Then
             Me.lblSubCategory.Text = "Sales Check to Commissary"
-        ElseIf _Transaction.ProductID = ThinClientServer.ProductIDs.ZeroBalanceCheck Then
+        ElseIf _Transaction.ProductID = BankAnalysisTypes.ReleaseCheck Then
             Me.lblSubCategory.Text = "Close - Check"
-        ElseIf _Transaction.ProductID = ThinClientServer.ProductIDs.ZeroBalanceChargeCard Then
+        ElseIf _Transaction.ProductID = BankAnalysisTypes.DebitRelease Then
             Me.lblSubCategory.Text = "Close - Payment Card ACH"
-        ElseIf _Transaction.ProductID = ThinClientServer.ProductIDs.WithdrawalOther Then
+        ElseIf _Transaction.ProductID = BankAnalysisTypes.OtherWithdrawals Then
             Me.lblSubCategory.Text = "Withdrawal - Other"
-        ElseIf _Transaction.ProductID = ThinClientServer.ProductIDs.DepositCash Then
+        ElseIf _Transaction.ProductID = BankAnalysisTypes.CashCheckMODeposit Then
             Me.lblSubCategory.Text = "Deposit - Cash/Check/MO"
-        ElseIf _Transaction.ProductID = ThinClientServer.ProductIDs.DepositOther Then
+        ElseIf _Transaction.ProductID = BankAnalysisTypes.OtherDeposits Then
             Me.lblSubCategory.Text = "Deposit - Other"
-        ElseIf _Transaction.ProductID = ThinClientServer.ProductIDs.Credit Then
+        ElseIf _Transaction.ProductID = BankAnalysisTypes.OtherCredits Then
             Me.lblSubCategory.Text = "Credit - Other"
-        ElseIf _Transaction.ProductID = ThinClientServer.ProductIDs.PS_PersonalWithdrawalRequest Then
+        ElseIf _Transaction.ProductID = BankAnalysisTypes.WithdrawalCheckVoid Then
             Me.lblSubCategory.Text = "Withdrawal - Check"
-        ElseIf _Transaction.ProductID = ThinClientServer.ProductIDs.PS_ReceivableDisbursementRequest Then
+        ElseIf _Transaction.ProductID = BankAnalysisTypes.ReceivableDisbursementCheckVoid Then
             Me.lblSubCategory.Text = "Receivable Disbursement Check"
-        ElseIf _Transaction.ProductID = ThinClientServer.ProductIDs.PS_SalesCheckToCommissaryCheck Then
+        ElseIf _Transaction.ProductID = BankAnalysisTypes.CommissaryCheckVoid Then
             Me.lblSubCategory.Text = "Sales Check to Commissary"
-        ElseIf _Transaction.ProductID = ThinClientServer.ProductIDs.PS_ZeroBalanceCheck Then
+        ElseIf _Transaction.ProductID = BankAnalysisTypes.ReleaseCheckVoid Then
             Me.lblSubCategory.Text = "Close - Check"
-        ElseIf _Transaction.ProductID = ThinClientServer.ProductIDs.PS_ZeroBalanceChargeCard Then
+        ElseIf _Transaction.ProductID = BankAnalysisTypes.DebitReleaseVoid Then
             Me.lblSubCategory.Text = "Close - Payment Card ACH"
-        ElseIf _Transaction.ProductID = ThinClientServer.ProductIDs.PS_WithdrawalOther Then
+        ElseIf _Transaction.ProductID = BankAnalysisTypes.OtherWithdrawalsVoid Then
             Me.lblSubCategory.Text = "Withdrawal - Other"
-        ElseIf _Transaction.ProductID = ThinClientServer.ProductIDs.PS_DepositCash Then
+        ElseIf _Transaction.ProductID = BankAnalysisTypes.CashCheckMODepositVoid Then
             Me.lblSubCategory.Text = "Deposit - Cash/Check/MO"
-        ElseIf _Transaction.ProductID = ThinClientServer.ProductIDs.PS_DepositOther Then
+        ElseIf _Transaction.ProductID = BankAnalysisTypes.OtherDepositsVoid Then
             Me.lblSubCategory.Text = "Deposit - Other"
-        ElseIf _Transaction.ProductID = ThinClientServer.ProductIDs.PS_CanteenCredit Then
+        ElseIf _Transaction.ProductID = BankAnalysisTypes.OtherCreditsVoid Then
             Me.lblSubCategory.Text = "Credit - Other"
         End If
 

@@ -560,7 +560,7 @@ Public Class rptBankInterestDistribution
     End Sub
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format
         If _Transaction IsNot Nothing Then
-            _Residents.DBFind(True, FinancialEntityList.DBFindEnum.fFindByFinancialEntityID, _Transaction.SecEntityID)
+            _Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _Transaction.SecEntityID)
             lblReceipt.Text = _Transaction.TransactionID
             lblAmount.ForeColor = Color.Black
 

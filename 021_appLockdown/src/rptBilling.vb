@@ -83,7 +83,7 @@ Public Class rptBilling
 			_TransactionEnumerator = _Transactions.GetEnumerator
 			' All users are loaded here because Detail_Format looks up each transaction's user by
 			' ID.
-			_Users.DBFind(UserList.DBFindEnum.dbfLoadAll, 0)
+			_Users.DBFind(UserList.DBFindEnum.AllUsers, 0)
 		End Set
 	End Property
 
@@ -95,9 +95,9 @@ Public Class rptBilling
 		' The restriction search runs only when at least one restriction exists, so an empty list
 		' loads every involved entity.
 		If _Restrictions IsNot Nothing AndAlso _Restrictions.Count > 0 Then
-			_Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.dbfFindInvolvedList, InvolvedIDList, Nothing, Nothing, _Restrictions, _RestrictionOperator)
+			_Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.EntityIDList, InvolvedIDList, Nothing, Nothing, _Restrictions, _RestrictionOperator)
 		Else
-			_Residents.DBFind(True, FinancialEntityList.DBFindEnum.dbfFindInvolvedList, InvolvedIDList)
+			_Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, InvolvedIDList)
 		End If
 	End Sub
 	Private _shade As Boolean = False
@@ -185,9 +185,9 @@ Public Class rptBilling
         ' A credit report describes the secondary entity of each transaction; other reports
         ' describe the primary entity.
         If _IsCreditReport Then
-            _tempResidents.DBFind(True, FinancialEntityList.DBFindEnum.dbfFindByEntityID, _Transaction.SecEntityID)
+            _tempResidents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _Transaction.SecEntityID)
         Else
-            _tempResidents.DBFind(True, FinancialEntityList.DBFindEnum.dbfFindByEntityID, _Transaction.PrimaryEntityID)
+            _tempResidents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _Transaction.PrimaryEntityID)
         End If
 
         If _tempResidents(0).EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then

@@ -83,16 +83,16 @@ Public Class rptBillingWithComments
         Set(ByVal Value As TransactionList)
             _Transactions = Value
             _TransactionEnumerator = _Transactions.GetEnumerator()
-            _Users.DBFind(UserList.DBFindEnum.UserKey, 0)
+            _Users.DBFind(UserList.DBFindEnum.AllUsers, 0)
         End Set
     End Property
 
     Private Sub LoadResidents()
         Dim sIDList As String = _Transactions.BuildInvolvedEntityIDList
         If _Restrictions IsNot Nothing AndAlso _Restrictions.Count > 0 Then
-            _Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.ValidForPeriod, sIDList, Nothing, Nothing, _Restrictions, _RestrictionOperator)
+            _Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.EntityIDList, sIDList, Nothing, Nothing, _Restrictions, _RestrictionOperator)
         Else
-            _Residents.DBFind(True, FinancialEntityList.DBFindEnum.ValidForPeriod, sIDList)
+            _Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, sIDList)
         End If
     End Sub
 

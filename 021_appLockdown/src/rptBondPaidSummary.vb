@@ -957,7 +957,7 @@ Public Class rptBondPaidSummary
         ' Resets page numbering so a rerun of the same report starts at page 1.
         _iPageNumber = 0
 
-        _Bondsmen.DBFind(True, FinancialEntityList.DBFindEnum.FindByGroupType, FinancialEntity.EntityGroupEnum.Bondsman)
+        _Bondsmen.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Bondsman)
     End Sub
 
 
@@ -1061,15 +1061,15 @@ Public Class rptBondPaidSummary
             BondPaidTransaction.DBFind(True, TransactionList.DBFindEnum.FindByBothDatesAndSecEntityID, 0, 0, _CurrentDate.Date, MaxDayDate(_CurrentDate))
             ' Each query covers one calendar day, from midnight of _CurrentDate to MaxDayDate of
             ' it.
-            PDTransactions.DBFind(True, TransactionList.DBFindEnum.FindByBothDatesAndBilltype_GrpHouseMisc, Transaction.TransactionType.PaperBond, 0, _CurrentDate.Date, MaxDayDate(_CurrentDate))
+            PDTransactions.DBFind(True, TransactionList.DBFindEnum.TransactionsByTypeEntityDate, Transaction.TransactionType.PaperBond, 0, _CurrentDate.Date, MaxDayDate(_CurrentDate))
 
-            BillingDetailTransactions.DBFind(True, TransactionList.DBFindEnum.FindByParentTransID, BondPaidTransaction.BuildParentTransIDList)
+            BillingDetailTransactions.DBFind(True, TransactionList.DBFindEnum.TransactionsByParentTransactionIDList, BondPaidTransaction.BuildParentTransIDList)
             '     ******* End of open the ledger for the action that happened on date *****      
 
             '     ******* open the ledger for the dates that connect to report date *****      
             Bonds = New TransactionList
-            Bonds.DBFind(True, TransactionList.DBFindEnum.FindByBothDatesAndBilltype, Transaction.BillTypeEnum.Bond, 0, _CurrentDate.Date, MaxDayDate(_CurrentDate))
-            Bonds.DBFind(False, TransactionList.DBFindEnum.FindByBothDatesAndBilltype, Transaction.BillTypeEnum.BondPayment, 0, _CurrentDate.Date, MaxDayDate(_CurrentDate))
+            Bonds.DBFind(True, TransactionList.DBFindEnum.ByBillTypeDate, Transaction.BillTypeEnum.Bond, 0, _CurrentDate.Date, MaxDayDate(_CurrentDate))
+            Bonds.DBFind(False, TransactionList.DBFindEnum.ByBillTypeDate, Transaction.BillTypeEnum.Bond, 0, _CurrentDate.Date, MaxDayDate(_CurrentDate))
             ' Only entries linked to a bond (OrigTransactionID > 0) are kept as fee additions.
             Bonds.CopyInto(AddedTransactions.BaseDataset, "OrigTransactionID > 0", DataViewRowState.CurrentRows)
 
@@ -1111,10 +1111,10 @@ Public Class rptBondPaidSummary
                 BondIDList.Append(TID)
             Next
             BondIDList.Append(")")
-            BondList.DBFind(True, TransactionList.DBFindEnum.FindByTransactionIDs, BondIDList.ToString)
+            BondList.DBFind(True, TransactionList.DBFindEnum.TransactionIDInList, BondIDList.ToString)
             BondList.LoadDetailList()
             ' Inmates are loaded for every bond of the day, before the agency filter is applied.
-            _Inmates.DBFind(True, FinancialEntityList.DBFindEnum.FindByEntIDs, BondList.BuildPrimaryEntityIDList)
+            _Inmates.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, BondList.BuildPrimaryEntityIDList)
 
             ' An AgencyID of 0 means all agencies. The filter has to be in place before the locked
             ' enumerator is taken, so that only that agency's bonds are listed.
@@ -1165,7 +1165,7 @@ Public Class rptBondPaidSummary
                         ' is expected to exist, since Item(0) is read without a check.
                         If BondTransactionByID Is Nothing Then
                             Dim tlist As New TransactionList
-                            tlist.DBFind(True, TransactionList.DBFindEnum.FindByTransactionID, CashFeeTransaction.ParentTransactionID)
+                            tlist.DBFind(True, TransactionList.DBFindEnum.TransactionByID, CashFeeTransaction.ParentTransactionID)
                             BondTransactionByID = tlist.Item(0)
 
                         End If

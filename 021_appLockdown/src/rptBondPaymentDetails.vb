@@ -208,8 +208,8 @@ Public Class rptBondPaymentDetails
         ' Bondsmen are loaded once per run, so Detail_Format can resolve depositor names without a
         ' query per row.
         _Bondsmen.DBFind(True,
-                         libLockdown.FinancialEntityList.DBFindEnum.byGroupIDList,
-                         libLockdown.FinancialEntity.EntityGroupEnum.Bondsmen)
+                         libLockdown.FinancialEntityList.DBFindEnum.EntityGroup,
+                         libLockdown.FinancialEntity.EntityGroupEnum.Bondsman)
     End Sub
 
     Private Sub PageHeader_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageHeader.Format
@@ -327,7 +327,7 @@ Public Class rptBondPaymentDetails
         If _BondEnumerator.MoveNext Then
             eArgs.EOF = False
             _BondTrans = _BondEnumerator.Current
-            _BondEntities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.byEntityIDList, _BondTrans.PrimaryEntityID)
+            _BondEntities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityIDList, _BondTrans.PrimaryEntityID)
             _BondEntity = _BondEntities.Item(0)
         Else
             eArgs.EOF = True

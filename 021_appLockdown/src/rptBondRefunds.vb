@@ -77,7 +77,7 @@ Public Class rptBondRefunds
 
         If _Bond Is Nothing Then Throw New Exception("Bond must be set for refund report")
         Dim BondDetailList As New TransactionDetailList
-        BondDetailList.DBFind(True, TransactionDetailList.DBFindEnum.TransactionID, _Bond.TransactionID)
+        BondDetailList.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, _Bond.TransactionID)
         If BondDetailList.Count = 0 Then Throw New Exception("Could not load detail for bond")
 
         Dim BondDetail As TransactionDetail = BondDetailList(0)
@@ -88,7 +88,7 @@ Public Class rptBondRefunds
         _TransactionEnumerator = _Transactions.GetLockedEnumerator
 
         Dim BondList As New FinancialEntityList
-        BondList.DBFind(True, FinancialEntityList.DBFindEnum.ID, _Bond.PrimaryEntityID)
+        BondList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _Bond.PrimaryEntityID)
 
         Dim Label As String
 

@@ -114,7 +114,7 @@ Partial Public Class rptBondSheet
             End If
 
             ' find the detail record,
-            Dim oDetail As TransactionDetail = Me._Transactions.Details.Find(TransactionDetailList.FindEnum.TransactionID, Me._Transaction.TransactionID)
+            Dim oDetail As TransactionDetail = Me._Transactions.Details.Find(TransactionDetailList.FindEnum.ByTransactionID, Me._Transaction.TransactionID)
 
             Me.lblCaseNumber.Text = oDetail.CaseNumber
             Me.lblCourtroom.Text = oDetail.Courtroom

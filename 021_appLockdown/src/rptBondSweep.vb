@@ -211,7 +211,7 @@ Partial Public Class rptBondSweep
             End If
 
             Me.Detail.Visible = True
-            Dim tempDetail As TransactionDetail = _Transactions.Details.Find(TransactionDetailList.FindEnum.Identity, _Transaction.TransactionID)
+            Dim tempDetail As TransactionDetail = _Transactions.Details.Find(TransactionDetailList.FindEnum.ByTransactionID, _Transaction.TransactionID)
 
             lblCaseNumber.Text = tempDetail.CaseNumber
 
@@ -230,18 +230,18 @@ Partial Public Class rptBondSweep
 
             txtComment.Text = _Transaction.CommentOrig
 
-            _tempEntities.DBFind(True, FinancialEntityList.DBFindEnum.Identity, _Transaction.PrimaryEntityID)
+            _tempEntities.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _Transaction.PrimaryEntityID)
             _tempEntity = _tempEntities(0)
 
             txtName.Text = _tempEntity.DisplayName
 
-            _tempContacts.DBFind(ContactList.DBFindEnum.FinancialEntity, _tempEntity.EntityID)
+            _tempContacts.DBFind(ContactList.DBFindEnum.ByEntityID, _tempEntity.EntityID)
 
             ' After the loop this holds the first Inmate contact, or the last contact when none is
             ' an Inmate, or stays Nothing when the list is empty.
             _tempContact = Nothing
             For Each _tempContact In _tempContacts
-                If _tempContact.Type = Contact.ContactType.Inmate Then Exit For
+                If _tempContact.Type = Contact.ContactType.Primary Then Exit For
             Next
 
             If _tempContact IsNot Nothing Then

@@ -144,7 +144,7 @@ Public Class rptBondsmanTotals
             _Bondsman = _BondsmanEnumerator.Current
             Dim tsTransactions As New TransactionList
 
-            tsTransactions.DBFind(True, TransactionList.DBFindEnum.dbfForFinancialEntityBetweenDates, _Bondsman.EntityID, 0, _StartDate, _EndDate)
+            tsTransactions.DBFind(True, TransactionList.DBFindEnum.ByEntityID_ALL, _Bondsman.EntityID, 0, _StartDate, _EndDate)
 
             For Each tTransaction In tsTransactions
                 ' Voided transactions count toward neither the amount nor the bond count.

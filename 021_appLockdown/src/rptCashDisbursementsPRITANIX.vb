@@ -193,7 +193,7 @@ Public Class rptCashDisbursementsPRITANIX
                         ' entity instead of advancing.
                         iTransCount += 1 'The order the code is in is very important based upon the above documentation.
                         If iTransCount = 1 Then
-                            tempTransactions.DBFind(True, TransactionList.DBFindEnum.TransactionID, trans.TransactionID)
+                            tempTransactions.DBFind(True, TransactionList.DBFindEnum.TransactionByID, trans.TransactionID)
                             _Transaction = tempTransactions(0)
                             _TransHash.Add(_Transaction.TransactionID, _Transaction)
                         ElseIf iTransCount > 1 Then
@@ -202,7 +202,7 @@ Public Class rptCashDisbursementsPRITANIX
                     End If
                 End If
             Next
-            _Users.DBFind(UserList.DBFindEnum.Userid, _Transaction.UserID)
+            _Users.DBFind(UserList.DBFindEnum.ByUserID, _Transaction.UserID)
             _User = _Users(0)
             eArgs.EOF = False
 
@@ -223,7 +223,7 @@ Public Class rptCashDisbursementsPRITANIX
                 iTransListRecInc = iTransListRecInc - 1
             End While
 
-            _Entities.DBFind(True, FinancialEntityList.DBFindEnum.FinancialEntityIDs, _Transactions.BuildPrimaryEntityIDList())
+            _Entities.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, _Transactions.BuildPrimaryEntityIDList())
             ' Rows within a day are ordered by entity last name.
             _Entities.ActivateFilter("", "LastName ASC", DataViewRowState.CurrentRows)
             _EntityEnumerator = _Entities.GetLockedEnumerator

@@ -19,7 +19,7 @@ Partial Public Class rptCashDrawer
     End Sub
     Private Sub rptTransactions_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
         _iPageNumber = 0
-        _Users.DBFind(UserList.DBFindEnum.Find_All, 0)
+        _Users.DBFind(UserList.DBFindEnum.AllUsers, 0)
         _Total1 = 0
         _Total2 = 0
         _Total5 = 0
@@ -41,7 +41,7 @@ Partial Public Class rptCashDrawer
         Dim bookingManagerCashDrawers As New CashDrawerList
         ' The drawer IDs collected here make cash entries from these drawers always show coin
         ' details.
-        bookingManagerCashDrawers.DBFind(CashDrawerList.DBFindEnum.FindByName, "")
+        bookingManagerCashDrawers.DBFind(CashDrawerList.DBFindEnum.ByName, "")
         For Each drawer In bookingManagerCashDrawers
             _BookingManagerCashDrawerIds.Add(drawer.CashDrawerID)
         Next
@@ -187,12 +187,12 @@ Partial Public Class rptCashDrawer
             If bShowRec Then
                 lblAmount.Text = MoneyFormat(lAmount)
                 Select Case _Transaction.Type
-                    Case Transaction.TransactionType.Cash
+                    Case Transaction.TransactionType.Add
                         Select Case _Transaction.AddType
                             Case Transaction.AddTypeEnum.Cash
                                 bIsManualEntry = True
                                 lblType.Text = "Cash"
-                                _TransactionDetails.DBFind(True, TransactionDetailList.DBFindEnum.Find_TransID, _Transaction.TransactionID)
+                                _TransactionDetails.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, _Transaction.TransactionID)
                                 For Each _TransactionDetail In _TransactionDetails
                                     If _TransactionDetails.Count > 0 Then
 
@@ -438,7 +438,7 @@ Partial Public Class rptCashDrawer
                     If _Transaction.Detail IsNot Nothing Then
                         ' DOC receipts look up the resident through the detail's RedirectEntityId,
                         ' not the transaction's primary entity.
-                        _Residents.DBFind(True, FinancialEntityList.DBFindEnum.FindByEntityID, _Transaction.Detail.RedirectEntityId)
+                        _Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _Transaction.Detail.RedirectEntityId)
                         If _Residents.Count > 0 Then
                             _Resident = _Residents(0)
                             txtDOCName.Text = _Resident.Name
@@ -448,21 +448,21 @@ Partial Public Class rptCashDrawer
                         End If
                     End If
                 Else
-                    _Residents.DBFind(True, FinancialEntityList.DBFindEnum.FindByEntityID, _Transaction.PrimaryEntityID)
+                    _Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _Transaction.PrimaryEntityID)
 
                     'V3-5259
                     Dim kioskTransaction As KioskTransaction = Nothing
                     ' Any exception from the lookup is treated as "no kiosk transaction", so the
                     ' comment just gets no "to <fund>" suffix.
                     Try
-                        kioskTransaction = _KioskTransactions.Find(KioskTransactionList.FindEnum.FindByGUIDRef, _Transaction.GUIDReference)
+                        kioskTransaction = _KioskTransactions.Find(KioskTransactionList.FindEnum.ByGUID, _Transaction.GUIDReference)
                     Catch ex As Exception
 
                     End Try
 
                     If kioskTransaction IsNot Nothing AndAlso kioskTransaction.EntityID > 0 Then
                         Dim feeFund As FinancialEntityList = New FinancialEntityList
-                        feeFund.DBFind(True, FinancialEntityList.DBFindEnum.FindByEntityID, kioskTransaction.EntityID)
+                        feeFund.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, kioskTransaction.EntityID)
                         If feeFund.Count > 0 Then
                             sSpace = "to " & feeFund(0).DisplayName
                         End If
@@ -477,8 +477,8 @@ Partial Public Class rptCashDrawer
                         Else
                             ' lblName is assigned only for cash, gift card, check void and gift
                             ' card void in this branch.
-                            If _Transaction.Type = Transaction.TransactionType.Cash OrElse _Transaction.Type = Transaction.TransactionType.GiftCard Then
-                                lblName.Text = _Transactions.Details.Find(TransactionDetailList.FindEnum.FindByTransactionID, _Transaction.TransactionID).DepositorName
+                            If _Transaction.Type = Transaction.TransactionType.Add OrElse _Transaction.Type = Transaction.TransactionType.GiftCard Then
+                                lblName.Text = _Transactions.Details.Find(TransactionDetailList.FindEnum.ByTransactionID, _Transaction.TransactionID).DepositorName
                             ElseIf _Transaction.Type = Transaction.TransactionType.CheckVoid OrElse _Transaction.Type = Transaction.TransactionType.GiftCardVoid Then
                                 _OrigTransaction.LoadDetail()
                                 lblName.Text = _OrigTransaction.Detail.DepositorName

@@ -91,7 +91,7 @@ Public Class rptCashProof
 		Dim lTotalStatementDisburse As Int64
 		Dim actBegin As Account
 
-        accounts.DBFind(True, AccountList.DBFindEnum.OrderByAccountNo, AccountList.AccountType.atEQUITY)
+        accounts.DBFind(True, AccountList.DBFindEnum.OrderByAccountNo, AccountList.AccountType.ASSET_BANK_ACCOUNT)
 
         For Each actBegin In accounts
             ' The shared _AccountChanges holds one window at a time, so SinceDate must be set
@@ -109,7 +109,7 @@ Public Class rptCashProof
         lblEndBankBalance.Text = MoneyFormat(lRegisterBalance)
 
         Reconciles = New ReconcileList
-        Reconciles.DBFind(ReconcileList.DBFindEnum.OrderByStatementDate, EndDate.AddDays(1), BankAccountID)
+        Reconciles.DBFind(ReconcileList.DBFindEnum.PriorTo, EndDate.AddDays(1), BankAccountID)
 
         ' Only the first entry of the ordered list is used. With no reconciliation, outstanding
         ' checks, deposits and bank balance print as zero, and the available balance falls back to
@@ -134,7 +134,7 @@ Public Class rptCashProof
             lblAvailableBalance.Text = MoneyFormat(lRegisterBalance)
         End If
 
-        accounts.DBFind(True, AccountList.DBFindEnum.OrderByAccountNo, AccountList.AccountType.atASSET)
+        accounts.DBFind(True, AccountList.DBFindEnum.OrderByAccountNo, AccountList.AccountType.ASSET_CASH_DRAWER)
 
         For Each actBegin In accounts
             _AccountChanges.SinceDate = EndDate
@@ -144,7 +144,7 @@ Public Class rptCashProof
 
         lblCashDrawers.Text = MoneyFormat(lCashDrawers)
 
-        accounts.DBFind(True, AccountList.DBFindEnum.OrderByAccountNo, AccountList.AccountType.atADJUSTMENT)
+        accounts.DBFind(True, AccountList.DBFindEnum.OrderByAccountNo, AccountList.AccountType.ASSET_CASH_IN_TRANSIT)
 
         For Each actBegin In accounts
             _AccountChanges.SinceDate = EndDate
@@ -154,7 +154,7 @@ Public Class rptCashProof
 
         lblCashInTransit.Text = MoneyFormat(lCashInTransit)
 
-        accounts.DBFind(True, AccountList.DBFindEnum.OrderByAccountNo, AccountList.AccountType.atSUSPENSE)
+        accounts.DBFind(True, AccountList.DBFindEnum.OrderByAccountNo, AccountList.AccountType.ASSET_BANK_TRANSFERS_IN_TRANSIT)
 
         For Each actBegin In accounts
             _AccountChanges.SinceDate = EndDate

@@ -684,7 +684,7 @@ Public Class rptCertificateOfPrisonerAccount
 				' the opening date and Duration months before today.
 				StartDate = .DateOpened
 				If StartDate < Today.AddMonths(-Duration) Then StartDate = Today.AddMonths(-Duration)
-				Deposits.DBFind(True, TransactionList.DBFindEnum.AccountIDDaterange, .EntityID, Nothing, Nothing, StartDate, EndDate)
+				Deposits.DBFind(True, TransactionList.DBFindEnum.ActiveDepositsByEntityByDate, .EntityID, Nothing, Nothing, StartDate, EndDate)
 				' Both bounds are exclusive, so a deposit cleared exactly at StartDate or EndDate
 				' is left out.
 				Deposits.ActivateFilter("DateCleared > '" & StartDate & "' AND DateCleared < '" & EndDate & "'", "DateCleared ASC", DataViewRowState.CurrentRows)

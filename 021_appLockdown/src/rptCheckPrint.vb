@@ -752,8 +752,8 @@ Public Class rptCheckPrint
             _Transactions = Value
             _TransactionEnumerator = _Transactions.GetEnumerator
             For Each t As Transaction In Transactions
-                If _BankAccounts.Find(BankAccountList.FindEnum.AccountID, t.BankAccountID) Is Nothing Then
-                    _BankAccounts.DBFind(False, BankAccountList.DBFindEnum.dbFindByID, t.BankAccountID, False)
+                If _BankAccounts.Find(BankAccountList.FindEnum.ByID, t.BankAccountID) Is Nothing Then
+                    _BankAccounts.DBFind(False, BankAccountList.DBFindEnum.ByID, t.BankAccountID, False)
                 End If
             Next
         End Set
@@ -836,7 +836,7 @@ Public Class rptCheckPrint
                 picResident1.Location = New PointF(6, lblAmount1.Location.Y)
                 picResident2.Location = New PointF(6, lblAmount3.Location.Y)
                 Dim RES As New FinancialEntityList
-                RES.DBFind(True, FinancialEntityList.DBFindEnum.dbFindByEntityID, _Transaction.PrimaryEntityID)
+                RES.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _Transaction.PrimaryEntityID)
                 Try
                     If RES.Count > 0 Then
                         Dim res2 As FinancialEntity = RES.Item(0)
@@ -856,11 +856,11 @@ Public Class rptCheckPrint
                             If res2.PhotoFile.Length > 0 Then
                                 ' Without shared folders the photo comes from the shared document
                                 ' store, and one Bitmap is shown in both pictures.
-                                Dim photo As System.Drawing.Bitmap = New System.Drawing.Bitmap(SharedDocument.GetDataByNameAndType(res2.PhotoFile, SharedDocument.FileTypes.ResidentPhotoDocument))
+                                Dim photo As System.Drawing.Bitmap = New System.Drawing.Bitmap(SharedDocument.GetDataByNameAndType(res2.PhotoFile, SharedDocument.FileTypes.PhotoFolder))
                                 picResident1.Image = photo
                                 picResident2.Image = photo
                             Else
-                                Dim photo As System.Drawing.Bitmap = New System.Drawing.Bitmap(SharedDocument.GetDataByNameAndType(res2.BookingID & ".jpg", SharedDocument.FileTypes.ResidentPhotoDocument))
+                                Dim photo As System.Drawing.Bitmap = New System.Drawing.Bitmap(SharedDocument.GetDataByNameAndType(res2.BookingID & ".jpg", SharedDocument.FileTypes.PhotoFolder))
                                 picResident1.Image = photo
                                 picResident2.Image = photo
                             End If
@@ -898,7 +898,7 @@ Public Class rptCheckPrint
             If Globals.GlobalSettings.UserOptions.CheckPrintAddress And PrintDefaultAddress Then
                 'Do tx specific addr exist?
                 Dim d As New TransactionDetailList
-                d.DBFind(True, TransactionDetailList.DBFindEnum.dbFindByTransaction, _Transaction.TransactionID)
+                d.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, _Transaction.TransactionID)
                 If d.Count > 0 Then
                     Dim det As TransactionDetail = d.Item(0)
                     ' Bond-fund checks that are not refunds use the business addresses of active
@@ -906,10 +906,10 @@ Public Class rptCheckPrint
                     ' The sort keeps their order stable.
                     If (Globals.GlobalSettings.UserOptions.FillBondAddress AndAlso Residents(0).IsBondFund) And _Transaction.CheckType <> Transaction.CheckTypes.BondRefund Then
                     'If Sheriff's Bond is going to a bondman, print the bondman
-                    _Contacts.DBFind(ContactList.DBFindEnum.dbFindByEntityTypeID, _Transaction.PrimaryEntityID, Contact.ContactType.ResidentAcct)
+                    _Contacts.DBFind(ContactList.DBFindEnum.ByEntityIDAndType, _Transaction.PrimaryEntityID, Contact.ContactType.Primary)
                     _Contacts.ActivateFilter("IsActive = 1", "LastName ASC, FirstName ASC, ContactID ASC")
                     If _Contacts.Count = 0 Then
-                        _Contacts.DBFind(ContactList.DBFindEnum.dbFindByEntityID, _Transaction.PrimaryEntityID)
+                        _Contacts.DBFind(ContactList.DBFindEnum.ByEntityID, _Transaction.PrimaryEntityID)
                         _Contacts.ActivateFilter("IsActive = 1", "LastName ASC, FirstName ASC, ContactID ASC")
                     End If
                     For Each _Contact In _Contacts
@@ -923,11 +923,11 @@ Public Class rptCheckPrint
                         ' original bond deposit, then to the transactions whose parent is that
                         ' deposit. An address is added only when exactly one such transaction
                         ' exists.
-                        ot.DBFind(True, TransactionList.DBFindEnum.dbFindByID, d(0).RefundedBondID)
+                        ot.DBFind(True, TransactionList.DBFindEnum.TransactionByID, d(0).RefundedBondID)
                         Dim st As Transaction = ot.Item(0)
                         'Second, the transaction that refunded the Sheriff's Bond must be identified
                         Dim rt As New TransactionList
-                        rt.DBFind(True, TransactionList.DBFindEnum.dbFindByParentTransaction, st.TransactionID)
+                        rt.DBFind(True, TransactionList.DBFindEnum.ChildTransactions, st.TransactionID)
                         Dim rt2 As Transaction = rt.Item(0)
                         If rt.Count = 1 Then
                             ' With no parent on that transaction, the home addresses of the
@@ -935,7 +935,7 @@ Public Class rptCheckPrint
                             ' its parent's detail.
                             If rt2.ParentTransactionID = 0 Then
                                 'If the bond was refunded to the person who deposited it, print their contact name/address
-                                _Contacts.DBFind(ContactList.DBFindEnum.dbFindByEntityTypeID, st.PrimaryEntityID, Contact.ContactType.ResidentAcct)
+                                _Contacts.DBFind(ContactList.DBFindEnum.ByEntityIDAndType, st.PrimaryEntityID, Contact.ContactType.Primary)
                                 _Contacts.ActivateFilter("IsActive = 1", "LastName ASC, FirstName ASC, ContactID ASC")
                                 For Each _Contact In _Contacts
                                     If _Contact.IsHomeAddressValid Then Comment &= _Contact.HomeStreet & vbLf & _Contact.HomeCity & " " & _Contact.HomeState & " " & _Contact.HomeZIP & vbLf & vbLf
@@ -943,7 +943,7 @@ Public Class rptCheckPrint
                             Else
                                 'If the bond was refunded to some other person or business, print that refund transaction's detail.
                                 Dim rt3 As New TransactionList
-                                rt3.DBFind(True, TransactionList.DBFindEnum.dbFindByID, rt2.ParentTransactionID)
+                                rt3.DBFind(True, TransactionList.DBFindEnum.TransactionByID, rt2.ParentTransactionID)
                                 If rt3.Count > 0 Then
                                     Dim rt4 As Transaction = rt3.Item(0)
                                     rt4.LoadDetail()
@@ -967,12 +967,12 @@ Public Class rptCheckPrint
                 Else
                     ' Without transaction detail, the entity group decides: clients get home
                     ' addresses, businesses get business addresses, and other groups get none.
-                    _Contacts.DBFind(ContactList.DBFindEnum.dbFindByEntityID, _Transaction.PrimaryEntityID)
+                    _Contacts.DBFind(ContactList.DBFindEnum.ByEntityID, _Transaction.PrimaryEntityID)
                     For Each _Contact In _Contacts
-                        If _Contact.Type = Contact.ContactType.ResidentAcct Then
-                            If Residents(0).EntityGroup = FinancialEntity.EntityGroupEnum.Client Then
+                        If _Contact.Type = Contact.ContactType.Primary Then
+                            If Residents(0).EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then
                                 If _Contact.IsHomeAddressValid Then Comment &= _Contact.HomeStreet & vbLf & _Contact.HomeCity & " " & _Contact.HomeState & " " & _Contact.HomeZIP & vbLf & vbLf
-                            ElseIf Residents(0).EntityGroup = FinancialEntity.EntityGroupEnum.Business Then
+                            ElseIf Residents(0).EntityGroup = FinancialEntity.EntityGroupEnum.SiteFund Then
                                 If _Contact.IsBusinessAddressValid Then Comment &= _Contact.BusinessStreet & vbLf & _Contact.BusinessCity & " " & _Contact.BusinessState & " " & _Contact.BusinessZIP & vbLf & vbLf
                             End If
                         End If
@@ -1003,7 +1003,7 @@ Public Class rptCheckPrint
             End If
             If Globals.GlobalSettings.UserOptions.PrintOptions.PrintMicrOnChecks Then
                 If Not _IsTestPrint Then
-                    Dim ta As BankAccount = _BankAccounts.Find(BankAccountList.FindEnum.AccountID, _Transaction.BankAccountID)
+                    Dim ta As BankAccount = _BankAccounts.Find(BankAccountList.FindEnum.ByID, _Transaction.BankAccountID)
                     ' The account for every transaction was loaded when Transactions was set. The
                     ' check number is zero-padded to six digits, so 123 becomes "c000123c".
                     lblMicrRouting.Text = "a" & ta.Routing & "a"
@@ -1131,7 +1131,7 @@ Public Class rptCheckPrint
             If Globals.GlobalSettings.StationConfig.AllowSharedFolders Then
                 picSignature.Image = System.Drawing.Image.FromFile(Globals.GlobalSettings.UserOptions.CheckSignatureImagePath)
             Else
-                picSignature.Image = System.Drawing.Image.FromStream(SharedDocument.GetDataByNameAndTypeAndPriority(SharedDocument.GenericTemplateFileNames.CheckSignatureImage, SharedDocument.FileTypes.GenericTemplateDocument, Globals.GlobalSettings.UserOptions.CheckSignatureImagePriority))
+                picSignature.Image = System.Drawing.Image.FromStream(SharedDocument.GetDataByNameAndTypeAndPriority(SharedDocument.GenericTemplateFileNames.CheckSignatureImage, SharedDocument.FileTypes.GenericTemplate, Globals.GlobalSettings.UserOptions.CheckSignatureImagePriority))
             End If
         ElseIf Not _IsTestPrint Then
             picSignature.Visible = False
@@ -1142,7 +1142,7 @@ Public Class rptCheckPrint
             If Globals.GlobalSettings.StationConfig.AllowSharedFolders Then
                 picLogo.Image = System.Drawing.Image.FromFile(Globals.GlobalSettings.UserOptions.CheckLogoImagePath)
             Else
-                picLogo.Image = System.Drawing.Image.FromStream(SharedDocument.GetDataByNameAndTypeAndPriority(SharedDocument.GenericTemplateFileNames.CheckLogoImage, SharedDocument.FileTypes.GenericTemplateDocument, Globals.GlobalSettings.UserOptions.CheckLogoImagePriority))
+                picLogo.Image = System.Drawing.Image.FromStream(SharedDocument.GetDataByNameAndTypeAndPriority(SharedDocument.GenericTemplateFileNames.CheckLogoImage, SharedDocument.FileTypes.GenericTemplate, Globals.GlobalSettings.UserOptions.CheckLogoImagePriority))
             End If
         Else
             picLogo.Visible = False

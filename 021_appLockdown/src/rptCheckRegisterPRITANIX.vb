@@ -892,7 +892,7 @@ Public Class rptCheckRegisterPRITANIX
             ' database is queried only when PrimaryEntityID changes. _Entities(0) expects DBFind
             ' to return at least one row.
             If _Entity Is Nothing OrElse _Entity.EntityID <> _Transaction.PrimaryEntityID Then
-                _Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.eEntityID, _Transaction.PrimaryEntityID)
+                _Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityID, _Transaction.PrimaryEntityID)
                 _Entity = _Entities(0)
             End If
             e.EOF = False
@@ -927,7 +927,7 @@ Public Class rptCheckRegisterPRITANIX
             lblProcDate.Text = _Transaction.DatePosted.ToShortDateString
             ' The third line matches the "InmateID/TransID/BK#" column header. Residents show
             ' their ID and booking ID. Other entities show "Fund" and an empty booking part.
-            If _Entity.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.eResident Then
+            If _Entity.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Resident Then
                 lblCheckPayToInfo.Text = _Transaction.PayableTo & vbCrLf & _Entity.DisplayName & vbCrLf _
                 & _Entity.ResidentIDString & "/" & _Transaction.TransactionID & "/" & _Entity.BookingID
             Else
@@ -948,7 +948,7 @@ Public Class rptCheckRegisterPRITANIX
                 ' expects that lookup to return a row.
                 lblVoided.Text = "Y"
                 tl = New libLockdown.TransactionList
-                tl.DBFind(True, libLockdown.TransactionList.DBFindEnum.eOriginalID, _Transaction.OrigTransactionID)
+                tl.DBFind(True, libLockdown.TransactionList.DBFindEnum.TransactionByID, _Transaction.OrigTransactionID)
                 lblCheckNo.Text = tl.Item(0).CheckNumber
                 lblIssueDate.Text = tl.Item(0).DatePosted.ToShortDateString
 

@@ -83,7 +83,7 @@ Public Class rptChecksDeposits
                         sbEntityIDList.Append(", ")
                         sbEntityIDList.Append(theTransaction.PrimaryEntityID)
                         sbEntityIDList.Append(")")
-                        _Residents.DBFind(False, FinancialEntityList.DBFindEnum.eTransactionEntryCheckWriting, sbEntityIDList.ToString)
+                        _Residents.DBFind(False, FinancialEntityList.DBFindEnum.EntityIDList, sbEntityIDList.ToString)
                         sbEntityIDList = New System.Text.StringBuilder
                         ResidentCount = 0
                     End If
@@ -93,7 +93,7 @@ Public Class rptChecksDeposits
             ' an empty list is never sent to DBFind.
             If (Not ResidentCount = 0) Then
                 sbEntityIDList.Append(")")
-                _Residents.DBFind(False, FinancialEntityList.DBFindEnum.eTransactionEntryCheckWriting, sbEntityIDList.ToString)
+                _Residents.DBFind(False, FinancialEntityList.DBFindEnum.EntityIDList, sbEntityIDList.ToString)
             End If
             _Transactions = value
             ' FetchData reads rows only through this enumerator, so assign the list through this
@@ -160,7 +160,7 @@ Public Class rptChecksDeposits
         ' Voided rows are loaded once per run and matched to each check in Detail_Format.
         If _IsVoidingRpt Then
             TransactionIDList = _Transactions.BuildTransactionIDList
-            _VoidedTransactions.DBFind(True, TransactionList.DBFindEnum.eTransactionsReports, TransactionIDList)
+            _VoidedTransactions.DBFind(True, TransactionList.DBFindEnum.TransactionIDInList, TransactionIDList)
         End If
     End Sub
 
@@ -212,7 +212,7 @@ Public Class rptChecksDeposits
 
         'Retrieve Name, Amount and Corresponding ID
         Select Case _Transaction.Type
-            Case Transaction.TransactionType.eCheckWrite
+            Case Transaction.TransactionType.Check
                 If _IsVoidingRpt Then
                     VoidedChecks = New TransactionList
                     'Copy to new list whose dataset can be modified
@@ -249,12 +249,12 @@ Public Class rptChecksDeposits
                 txtComment.Text = _Transaction.PayableTo
                 lblNumber.Visible = True
                 lblNumber.Text = _Transaction.DisplayCheckNumber & " " '1 Space for SlimMargin
-            Case Transaction.TransactionType.eDeposit
+            Case Transaction.TransactionType.Deposit
                 txtComment.Text = _Transaction.CommentOrig
                 lblNumber.Visible = False
-            Case Transaction.TransactionType.eCheckVoid
+            Case Transaction.TransactionType.CheckVoid
                 ' Looks up the original check so the void row shows its payee and number.
-                _tempTransactions.DBFind(True, TransactionList.DBFindEnum.eTransactionWithIDnType, _Transaction.OrigTransactionID)
+                _tempTransactions.DBFind(True, TransactionList.DBFindEnum.TransactionByID, _Transaction.OrigTransactionID)
                 If _tempTransactions.Count < 1 Then
                     txtComment.Text = "UNKNOWN VOIDED CHECK"
                 Else
@@ -278,7 +278,7 @@ Public Class rptChecksDeposits
         If Not resident Is Nothing Then
             ' The ID is shown only for resident accounts outside the replacement-check subgroup;
             ' every other row gets a blank.
-            If resident.EntityGroup = FinancialEntity.EntityGroupEnum.eResidentGroup And resident.ResidentSubGroup <> FinancialEntity.ResidentSubGroups.eReplacementCheck Then
+            If resident.EntityGroup = FinancialEntity.EntityGroupEnum.Resident And resident.ResidentSubGroup <> FinancialEntity.ResidentSubGroups.NotHoused Then
                 lblID.Text = resident.ResidentIDString
             Else
                 lblID.Text = ""

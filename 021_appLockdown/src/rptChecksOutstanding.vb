@@ -172,7 +172,7 @@ Public Class rptChecksOutstanding
     End Sub
 
     Private Sub PageFooter_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageFooter.Format
-        Dim GS As New libLockdown.GlobalSettings
+        Dim GS As libLockdown.Globals = libLockdown.Globals.GlobalSettings
         ' The counter advances once per page footer. Page headers format before their footer, so
         ' the first page header sees 0 and the second sees 1.
         _iPageNumber += 1
@@ -201,7 +201,7 @@ Public Class rptChecksOutstanding
         If _iPageNumber = 0 Then
             PageHeader.Visible = True
         Else
-            PageHeader.Visible = libLockdown.GlobalSettings.UserOptions.ShowReportHeaderFooter("")
+            PageHeader.Visible = libLockdown.Globals.GlobalSettings.UserOptions.ShowReportHeaderFooter("")
         End If
 
         ' The per-page title is forced visible from the second page on. On the first page it keeps

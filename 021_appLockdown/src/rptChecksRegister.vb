@@ -112,22 +112,22 @@ Public Class rptChecksRegister
 	Private Sub rptTransactions_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.ReportStart
 		'Get beginning balance...
 		Dim accounts As New AccountList
-		accounts.DBFind(True, AccountList.DBFindEnum.eBankAccount1000, AccountList.AccountType.atAssets)
+		accounts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.ASSET_BANK_ACCOUNT)
 		Dim bankAccounts As New BankAccountList
 		If _BankAccountID = 0 Then
 			'All funds...
-			bankAccounts.DBFind(BankAccountList.DBFindEnum.eBankAccountAllPrimary, "")
+			bankAccounts.DBFind(BankAccountList.DBFindEnum.All, "")
 			For Each account As BankAccount In bankAccounts
 				' With no account ID, the beginning balance is the sum over every primary bank
 				' account as of StartDate.
 				_BeginningBalance += account.GetRegisterBalance(_StartDate)
 			Next
 		Else
-			bankAccounts.DBFind(BankAccountList.DBFindEnum.eBankAccountID, _BankAccountID)
+			bankAccounts.DBFind(BankAccountList.DBFindEnum.ByID, _BankAccountID)
 			_BeginningBalance = bankAccounts(0).GetRegisterBalance(_StartDate)
 		End If
 
-		_Funds.DBFind(True, FinancialEntityList.DBFindEnum.eFundSummary6020, 0)
+		_Funds.DBFind(True, FinancialEntityList.DBFindEnum.SiteFunds, 0)
 
 		_iPageNumber = 0
 
@@ -180,7 +180,7 @@ Public Class rptChecksRegister
 			lblDate.Text = _Transaction.DatePosted.ToShortDateString
 
 			Select Case _Transaction.Type
-				Case Transaction.TransactionType.eAPCheck2000
+				Case Transaction.TransactionType.Check
 					txtComment.Text = _Transaction.PayableTo
 					txtFrom.Visible = True
 					txtFrom.Text = _Funds.Find(_Transaction.PrimaryEntityID).DisplayName
@@ -189,16 +189,16 @@ Public Class rptChecksRegister
                     ' Checks reduce the balance. Each void type carries the opposite sign of its
                     ' original, so a void cancels its original in the running balance.
                     multiplier = -1
-                Case Transaction.TransactionType.eDeposit3000, Transaction.TransactionType.eDebitMemo6000, Transaction.TransactionType.eJournal7001, Transaction.TransactionType.eCreditMemo8000, Transaction.TransactionType.eInterestCreditCard9001, Transaction.TransactionType.eDebitCardPurchase19201, Transaction.TransactionType.eTransfer31001, Transaction.TransactionType.eCreditCardPayment32000
+                Case Transaction.TransactionType.Deposit, Transaction.TransactionType.eDebitMemo6000, Transaction.TransactionType.eJournal7001, Transaction.TransactionType.BankMiscCredit, Transaction.TransactionType.eInterestCreditCard9001, Transaction.TransactionType.eDebitCardPurchase19201, Transaction.TransactionType.eTransfer31001, Transaction.TransactionType.eCreditCardPayment32000
 					txtComment.Text = _Transaction.CommentOrig
 					lblNumber.Visible = True
 					lblNumber.Text = _Transaction.DisplayType
 					multiplier = 1
 					txtFrom.Visible = False
-				Case Transaction.TransactionType.eAPCheckVoid2001
+				Case Transaction.TransactionType.CheckVoid
 					' Looks up the original check to show its payee and number. If there is no
 					' match, the amount still counts and only the text reports an unknown check.
-					_tempTransactions.DBFind(True, TransactionList.DBFindEnum.eTransactionVoidCheck4000, _Transaction.OrigTransactionID)
+					_tempTransactions.DBFind(True, TransactionList.DBFindEnum.TransactionByID, _Transaction.OrigTransactionID)
 					multiplier = 1
 					If _tempTransactions.Count < 1 Then
 						txtComment.Text = "UNKNOWN VOIDED CHECK"
@@ -212,7 +212,7 @@ Public Class rptChecksRegister
                             lblNumber.Visible = True
                         End With
 					End If
-				Case Transaction.TransactionType.eDepositVoid3001, Transaction.TransactionType.eDebitMemoVoid6001, Transaction.TransactionType.eJournalVoid7000, Transaction.TransactionType.eCreditMemoVoid8001, Transaction.TransactionType.eInterestCreditCardVoid9000, Transaction.TransactionType.eDebitCardPurchaseVoid19200, Transaction.TransactionType.eTransferVoid31000, Transaction.TransactionType.eCreditCardPaymentVoid32001
+				Case Transaction.TransactionType.DepositVoid, Transaction.TransactionType.eDebitMemoVoid6001, Transaction.TransactionType.eJournalVoid7000, Transaction.TransactionType.BankMiscCreditVoid, Transaction.TransactionType.eInterestCreditCardVoid9000, Transaction.TransactionType.eDebitCardPurchaseVoid19200, Transaction.TransactionType.eTransferVoid31000, Transaction.TransactionType.eCreditCardPaymentVoid32001
 					txtFrom.Visible = False
 					lblNumber.Visible = True
 					lblNumber.Text = _Transaction.DisplayType

@@ -111,7 +111,7 @@ Public Class rptCollections
 			' name from that list, so this property must be assigned before the report runs.
 			_TransactionEnumerator = _Transactions.GetEnumerator
 
-			_Users.DBFind(UserList.DBFindEnum.FindAllUsers, 0)
+			_Users.DBFind(UserList.DBFindEnum.AllUsers, 0)
 		End Set
 	End Property
 	Public Property bDailySubtotals() As Boolean
@@ -146,9 +146,9 @@ Public Class rptCollections
 		Dim ResidentID As String = _Transactions.BuildInvolvedEntityIDList()
 
 		If _Restrictions Is Nothing OrElse _Restrictions.Count <= 0 Then
-			_Residents.DBFind(True, FinancialEntityList.DBFindEnum.FindEntityByIDList, ResidentID)
+			_Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, ResidentID)
 		Else
-			_Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.FindEntityByIDList, ResidentID, Nothing, Nothing, _Restrictions, _RestrictionOperator)
+			_Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.EntityIDList, ResidentID, Nothing, Nothing, _Restrictions, _RestrictionOperator)
 		End If
 	End Sub
 	Public Property MoneyReceipts() As Boolean
@@ -1036,7 +1036,7 @@ Public Class rptCollections
                 If _Transaction.PrimaryEntityID = _Entity.EntityID Then
                     ' The counterpart is the other side of the transaction. For Void or Reversal
                     ' rows in money-receipts mode, the primary entity is looked up instead.
-                    If (_Transaction.Type = TransactionTypeEnum.Void Or _Transaction.Type = TransactionTypeEnum.Reversal) And _MoneyReceipts = True Then
+                    If (_Transaction.IsVoidTransaction() Or _Transaction.Type = Transaction.TransactionType.Reversal) And _MoneyReceipts = True Then
                         rstEntity = _Residents.Find(_Transaction.PrimaryEntityID)
                     Else
                         rstEntity = _Residents.Find(_Transaction.SecEntityID)
@@ -1087,7 +1087,7 @@ Public Class rptCollections
                         Dim rsttmp As New FinancialEntityList
 
                         If rsttmp.Find(_Transaction.SecEntityID) Is Nothing Then
-                            rsttmp.DBFind(False, FinancialEntityList.DBFindEnum.EntityByID, _Transaction.SecEntityID)
+                            rsttmp.DBFind(False, FinancialEntityList.DBFindEnum.EntityID, _Transaction.SecEntityID)
                             rstNewEntity = rsttmp.Find(_Transaction.SecEntityID)
                         End If
 
@@ -1105,7 +1105,7 @@ Public Class rptCollections
                     If _DebitTimeReport = True Then
                         ' The banking fee moves the amount toward zero. For example, 5000 with a
                         ' fee of 150 becomes 4850, and -5000 becomes -4850.
-                        rstFundTotal = _ParentDetails.Find(TransactionDetailList.FindEnum.TransactionID, _Transaction.OrigTransactionID)
+                        rstFundTotal = _ParentDetails.Find(TransactionDetailList.FindEnum.ByTransactionID, _Transaction.OrigTransactionID)
                         If Not rstFundTotal Is Nothing Then
                             If lAmount > 0 Then
                                 lAmount -= rstFundTotal.BankingFee

@@ -66,7 +66,7 @@ Public Class rptCollectionsByFund
             _Transactions = value
 
             _TransactionEnumerator = _Transactions.GetEnumerator()
-            _Users.DBFind(UserList.DBFindEnum.eColAliasFullName, 0)
+            _Users.DBFind(UserList.DBFindEnum.AllUsers, 0)
 
         End Set
     End Property
@@ -907,7 +907,7 @@ Public Class rptCollectionsByFund
 
             ' find the Monthly or Late Fee transactions
             If (curTransaction.Type = 4501) Then
-                tempTransListByOrig.DBFind(True, TransactionList.DBFindEnum.eColOrigTransID, curTransaction.OrigTransactionID)
+                tempTransListByOrig.DBFind(True, TransactionList.DBFindEnum.TransactionByID, curTransaction.OrigTransactionID)
 
                 If (tempTransListByOrig.Count > 0) Then
                     OriginalTA = tempTransListByOrig.Item(0)
@@ -921,15 +921,15 @@ Public Class rptCollectionsByFund
             ' if this is RDB, find the original by better way
             If (_isResidentDebtBilling) Then
                 If OriginalTA Is Nothing Then
-                    tempTransListByOrig.DBFind(True, TransactionList.DBFindEnum.eColOrigTransID, curTransaction.ParentTransactionID)
+                    tempTransListByOrig.DBFind(True, TransactionList.DBFindEnum.TransactionByID, curTransaction.ParentTransactionID)
                 Else
-                    tempTransListByOrig.DBFind(True, TransactionList.DBFindEnum.eColOrigTransID, OriginalTA.ParentTransactionID)
+                    tempTransListByOrig.DBFind(True, TransactionList.DBFindEnum.TransactionByID, OriginalTA.ParentTransactionID)
                 End If
             Else
                 If OriginalTA Is Nothing Then
-                    tempTransListByOrig.DBFind(True, TransactionList.DBFindEnum.eColOrigTransID, curTransaction.OrigTransactionID)
+                    tempTransListByOrig.DBFind(True, TransactionList.DBFindEnum.TransactionByID, curTransaction.OrigTransactionID)
                 Else
-                    tempTransListByOrig.DBFind(True, TransactionList.DBFindEnum.eColOrigTransID, OriginalTA.OrigTransactionID)
+                    tempTransListByOrig.DBFind(True, TransactionList.DBFindEnum.TransactionByID, OriginalTA.OrigTransactionID)
                 End If
             End If
 
@@ -945,7 +945,7 @@ Public Class rptCollectionsByFund
 
             ' if this is not RDB use the LF's parent's TE's
             If (Not _isResidentDebtBilling) Then
-                tempTransListByOrig.DBFind(True, TransactionList.DBFindEnum.eColOrigTransID, OrigTrans.ParentTransactionID)
+                tempTransListByOrig.DBFind(True, TransactionList.DBFindEnum.TransactionByID, OrigTrans.ParentTransactionID)
 
                 If (tempTransListByOrig.Count > 0) Then
                     OriginalTA = tempTransListByOrig.Item(0)
@@ -961,7 +961,7 @@ Public Class rptCollectionsByFund
             End If
         Next
 
-        _Funds.DBFind(True, FinancialEntityList.DBFindEnum.eColAliasAll, 0)
+        _Funds.DBFind(True, FinancialEntityList.DBFindEnum.All, 0)
 
         ' The report's own entity is excluded from the funds, and the funds are ordered by name.
         ' _Entity must be set before the report runs, or this line fails.
@@ -1068,13 +1068,13 @@ Public Class rptCollectionsByFund
                 ' The account shown is whichever side of the transaction is not the report's
                 ' entity. The lookup is expected to return at least one row.
                 If (_Transaction.PrimaryEntityID = _Entity.EntityID) Then
-                    _tempResidents.DBFind(True, FinancialEntityList.DBFindEnum.eColAliasEntityID, _Transaction.SecEntityID)
+                    _tempResidents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _Transaction.SecEntityID)
                 Else
-                    _tempResidents.DBFind(True, FinancialEntityList.DBFindEnum.eColAliasEntityID, _Transaction.PrimaryEntityID)
+                    _tempResidents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _Transaction.PrimaryEntityID)
                 End If
 
 
-                If _tempResidents(0).EntityGroup = FinancialEntity.EntityGroupEnum.egResidents Then
+                If _tempResidents(0).EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then
                     lblID.Text = _tempResidents(0).ResidentIDString
                 Else
                     lblID.Text = ""
@@ -1084,7 +1084,7 @@ Public Class rptCollectionsByFund
 
                 ' Rows whose account is not a resident stay hidden and are left out of every total
                 ' and count.
-                If _tempResidents(0).EntityGroup <> FinancialEntity.EntityGroupEnum.egResidents Then
+                If _tempResidents(0).EntityGroup <> FinancialEntity.EntityGroupEnum.Resident Then
                     Detail.Visible = False
                 Else
                     ' Totals are kept in hundredths as Long. For example, an amount of 12.34 adds

@@ -120,7 +120,7 @@ Public Class rptCollectionsSummary
         If _Resident IsNot Nothing Then
             ' Every entity is still fetched, but non-accounts and accounts with a zero total are
             ' hidden. They are also left out of the resident count.
-            If _Resident.EntityGroup <> FinancialEntity.EntityGroupEnum.Account OrElse _ResidentTotal = 0 Then
+            If _Resident.EntityGroup <> FinancialEntity.EntityGroupEnum.Resident OrElse _ResidentTotal = 0 Then
                 Detail.Visible = False
             Else
                 _TotalResidents += 1
@@ -139,7 +139,7 @@ Public Class rptCollectionsSummary
 
             _ResidentTotal = 0
 
-            If _Resident.EntityGroup = FinancialEntity.EntityGroupEnum.Account Then
+            If _Resident.EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then
                 ' Only transactions where this account is the primary or the secondary entity
                 ' count toward its total.
                 _Transactions.ActivateFilter("PrimaryEntityID = " & _Resident.EntityID & " OR SecEntityID = " & _Resident.EntityID, "", DataViewRowState.CurrentRows)

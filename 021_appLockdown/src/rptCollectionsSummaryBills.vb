@@ -122,7 +122,7 @@ Public Class rptCollectionsSummaryBills
         Dim daysPerMonth As Integer
 
         If _Resident Is Nothing = False Then
-            If _Resident.EntityGroup = FinancialEntity.EntityGroupEnum.AccountsReceivable Then
+            If _Resident.EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then
                 ' The resident may be either party of a transaction. Sorting by origtransactionid
                 ' keeps entries of the same bill together.
                 _Transactions.ActivateFilter("primaryentityid = " & _Resident.EntityID & " or secentityid = " & _Resident.EntityID, "origtransactionid ASC")
@@ -174,7 +174,7 @@ Public Class rptCollectionsSummaryBills
             End If
 
             ' Hidden rows are not counted in the resident total.
-            If _Resident.EntityGroup <> FinancialEntity.EntityGroupEnum.AccountsReceivable OrElse _ResidentTotal = 0 Then
+            If _Resident.EntityGroup <> FinancialEntity.EntityGroupEnum.Resident OrElse _ResidentTotal = 0 Then
                 Detail.Visible = False
             Else
                 _TotalResidents += 1

@@ -161,7 +161,7 @@ Public Class rptCollectionsWithComments
             ' Detail_Format looks users up in _Users, which is filled only here. Transactions must
             ' be assigned before the report runs.
             _TransactionEnumerator = _Transactions.GetEnumerator()
-            _Users.DBFind(UserList.DBFindEnum.GetUsersByGroup, 0)
+            _Users.DBFind(UserList.DBFindEnum.AllUsers, 0)
         End Set
     End Property
 
@@ -182,10 +182,10 @@ Public Class rptCollectionsWithComments
         Dim sEntityIDList As String = _Transactions.BuildInvolvedEntityIDList()
 
         If _Restrictions IsNot Nothing AndAlso _Restrictions.Count > 0 Then
-            _Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.GetByEntityIDList, sEntityIDList, Nothing, Nothing,
+            _Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.EntityIDList, sEntityIDList, Nothing, Nothing,
                                        _Restrictions, _RestrictionOperator)
         Else
-            _Residents.DBFind(True, FinancialEntityList.DBFindEnum.GetByEntityIDList, sEntityIDList)
+            _Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, sEntityIDList)
         End If
     End Sub
 
@@ -1203,8 +1203,8 @@ Public Class rptCollectionsWithComments
                     ' AndAlso binds tighter than OrElse, so this reads as AssessMoney OrElse
                     ' (Adjustment AndAlso _MoneyReceipts). For those types the resident is the
                     ' primary entity itself. Otherwise it is the secondary entity.
-                    If _Transaction.Type = Transaction.TransactionTypeEnum.AssessMoney OrElse _
-                         _Transaction.Type = Transaction.TransactionTypeEnum.Adjustment AndAlso _MoneyReceipts Then
+                    If _Transaction.Type = Transaction.TransactionType.AssessMoney OrElse _
+                         _Transaction.Type = Transaction.TransactionType.AccountingAdjustment AndAlso _MoneyReceipts Then
                         oResidentEntity = _Residents.Find(_Transaction.PrimaryEntityID)
                     Else
                         oResidentEntity = _Residents.Find(_Transaction.SecEntityID)
@@ -1259,7 +1259,7 @@ Public Class rptCollectionsWithComments
                         ' A new list is empty, so this Find is always Nothing and the database is
                         ' queried once per row.
                         If oEntityList.Find(_Transaction.SecEntityID) Is Nothing Then
-                            oEntityList.DBFind(False, FinancialEntityList.DBFindEnum.GetByEntityID, _Transaction.SecEntityID)
+                            oEntityList.DBFind(False, FinancialEntityList.DBFindEnum.EntityID, _Transaction.SecEntityID)
                             oUserEntity = oEntityList.Find(_Transaction.SecEntityID)
                         End If
 

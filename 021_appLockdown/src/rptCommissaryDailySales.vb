@@ -166,7 +166,7 @@ Partial Public Class rptCommissaryDailySales
     Private Sub DailySales_Group2Header(ByVal sender As Object, ByVal e As System.EventArgs) Handles gpInmateNameID.Format
 
         ' Non-inmate entities get no header or footer, and Detail hides their rows too.
-        If (_Entity IsNot Nothing) AndAlso _Entity.EntityGroup = FinancialEntity.EntityGroupEnum.Inmate Then
+        If (_Entity IsNot Nothing) AndAlso _Entity.EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then
             lblgpResidentID.Text = _Entity.ResidentIDString
             lblgpResidentName.Text = _Entity.Name
             gpInmateNameID.Visible = True
@@ -186,7 +186,7 @@ Partial Public Class rptCommissaryDailySales
         Dim totalcashamt As Long = 0
 
         If Not _ProductGroup Is Nothing AndAlso _
-            Not _Entity Is Nothing AndAlso _Entity.EntityGroup = FinancialEntity.EntityGroupEnum.Inmate Then
+            Not _Entity Is Nothing AndAlso _Entity.EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then
 
             lblItemGroup.Text = _ProductGroup.Name
 
@@ -211,7 +211,7 @@ Partial Public Class rptCommissaryDailySales
                 Else
                     oTransactions = New TransactionList
 
-                    oTransactions.DBFind(True, TransactionList.DBFindEnum.TransactionIDs, _InvoiceDetails.Item(0).InvoiceID)
+                    oTransactions.DBFind(True, TransactionList.DBFindEnum.TransactionByID, _InvoiceDetails.Item(0).InvoiceID)
                     oUserList.DBFind(UserList.DBFindEnum.ByUserID, oTransactions.Item(0).UserID)
                 End If
                 If oUserList.Count > 0 Then
@@ -244,7 +244,7 @@ Partial Public Class rptCommissaryDailySales
     End Sub
 
     Private Sub DailySales_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
-        _Invoices.DBFind(True, TransactionList.DBFindEnum.CommissaryInvoicesByDateRange, 0, 0, _StartDate, _EndDate)
+        _Invoices.DBFind(True, TransactionList.DBFindEnum.CustomerInvoicesAllPosted, 0, 0, _StartDate, _EndDate)
 
         ' In non-daily mode all details and entities for the whole date range are loaded here,
         ' once. Daily mode reloads them per day in FetchData.
@@ -262,7 +262,7 @@ Partial Public Class rptCommissaryDailySales
                 PostingPairs.DBFind(True, TransactionList.DBFindEnum.ByCheckTransactionID, oTransaction.TransactionID)
 
                 For Each oTransactionPair As Transaction In PostingPairs
-                    _Entities.DBFind(False, FinancialEntityList.DBFindEnum.ByEntityID, oTransactionPair.PrimaryEntityID)
+                    _Entities.DBFind(False, FinancialEntityList.DBFindEnum.EntityID, oTransactionPair.PrimaryEntityID)
                 Next oTransactionPair
             Next oTransaction
 
@@ -335,7 +335,7 @@ Partial Public Class rptCommissaryDailySales
                 _Entities.Clear()
 
                 For Each oTransaction As Transaction In invoicepair
-                    _Entities.DBFind(False, FinancialEntityList.DBFindEnum.ByEntityID, oTransaction.PrimaryEntityID)
+                    _Entities.DBFind(False, FinancialEntityList.DBFindEnum.EntityID, oTransaction.PrimaryEntityID)
                 Next
 
 

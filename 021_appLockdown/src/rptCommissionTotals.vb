@@ -703,10 +703,10 @@ Public Class rptCommissionTotals
                 _TotalAmount -= _Transaction.ClrAmount
 
                 _TransactionList = New TransactionList
-                _TransactionList.DBFind(True, TransactionList.DBFindEnum.ClrID, _Transaction.CreditOrigTransID)
+                _TransactionList.DBFind(True, TransactionList.DBFindEnum.TransactionByID, _Transaction.CreditOrigTransID)
 
                 'We need to know the total sales amount of the crediting invoice
-                lCreditingAmount = InvoiceDetailList.DBSum(InvoiceDetailList.DBSumEnum.InvoiceID, _TransactionList.Item(0).InvoiceID, _Invoice.InvoiceID)
+                lCreditingAmount = InvoiceDetailList.DBSum(InvoiceDetailList.DBSumEnum.SubTotalByCreditInvoiceIDAndInvoiceID, _TransactionList.Item(0).InvoiceID, _Invoice.InvoiceID)
 
                 ' The original invoice is taken from the loaded Invoices when present. Otherwise
                 ' it is read from the database.
@@ -714,11 +714,11 @@ Public Class rptCommissionTotals
 
                 If rInvoice Is Nothing Then
                     Dim rInvoiceList As New InvoiceList
-                    rInvoiceList.DBFind(InvoiceList.DBFindEnum.InvoiceID, _TransactionList.Item(0).InvoiceID)
+                    rInvoiceList.DBFind(InvoiceList.DBFindEnum.ByInvoiceID, _TransactionList.Item(0).InvoiceID)
                     rInvoice = rInvoiceList(0)
                 End If
 
-                lCommissionableAmount = InvoiceDetailList.DBSum(InvoiceDetailList.DBSumEnum.CreditInvoiceID, _TransactionList.Item(0).InvoiceID, _Invoice.InvoiceID)
+                lCommissionableAmount = InvoiceDetailList.DBSum(InvoiceDetailList.DBSumEnum.CommissionExemptAmountByCreditInvoiceIDAndInvoiceID, _TransactionList.Item(0).InvoiceID, _Invoice.InvoiceID)
 
                 lblCommissionAmount.Text = MoneyFormat(0 - _Transaction.ClrAmount)
                 lblInvoice.Text = _Invoice.Comment
@@ -732,7 +732,7 @@ Public Class rptCommissionTotals
                 ' footer.
                 _TotalAmount += _Transaction.ClrAmount
 
-                lCommissionableAmount = InvoiceDetailList.DBSum(InvoiceDetailList.DBSumEnum.CreditedInvoiceID, _Invoice.InvoiceID)
+                lCommissionableAmount = InvoiceDetailList.DBSum(InvoiceDetailList.DBSumEnum.CommissionExemptAmount, _Invoice.InvoiceID)
 
                 lblCommissionAmount.Text = MoneyFormat(_Transaction.ClrAmount)
                 lblInvoice.Text = _Invoice.Comment

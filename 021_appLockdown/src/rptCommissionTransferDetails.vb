@@ -18,7 +18,7 @@ Public Class rptCommissionTransferDetails
             Dim ReferenceTransactions As New TransactionList
             ' Invoice must be set before ReferenceInvoice, because this line reads
             ' Invoice.InvoiceID. Each assignment reloads _Transactions from the database.
-            _Transactions.DBFind(True, TransactionList.DBFindEnum.dbfindFromInvoice, Invoice.InvoiceID)
+            _Transactions.DBFind(True, TransactionList.DBFindEnum.InvoiceTransByInvoiceID, Invoice.InvoiceID)
             ReferenceTransactions.DBFind(True, TransactionList.DBFindEnum.dbfindFromInvoiceSaleEntity, _ReferenceInvoice.InvoiceID, Globals.GlobalSettings.UserOptions.DefaultSaleEntityID(""), 0)
 
             ' This keeps only this invoice's transactions that credit a transaction on the
@@ -1010,7 +1010,7 @@ Public Class rptCommissionTransferDetails
         Dim pricelist As New PriceListList
         ' The tax columns are shown if any price list used by these invoice details is taxable.
         ' InvoiceDetails must therefore be set before the report runs.
-        pricelist.DBFind(True, PriceListList.DBFindEnum.dbfindFromInvoiceIDList, InvoiceDetails.BuildUniqueIDList, True)
+        pricelist.DBFind(True, PriceListList.DBFindEnum.ByIDList, InvoiceDetails.BuildUniqueIDList(InvoiceDetailList.BuildListTypeEnum.PriceListID), True)
         For Each p In pricelist
             _ShowTax = _ShowTax OrElse p.IsTaxable
         Next p

@@ -155,12 +155,12 @@ Public Class rptCurrentChecksOutstandingWithContactInfo
 
             Dim FinancialEntity As FinancialEntity = _PrimaryEntities.Find(_Transaction.PrimaryEntityID)
             ' The contact is found by the financial entity's ID, not by the transaction.
-            Dim Contact As Contact = _Contacts.Find(ContactList.FindEnum.ContactID, FinancialEntity.EntityID)
-            Dim TransactionDetail As TransactionDetail = _TransactionDetails.Find(TransactionDetailList.FindEnum.TransactionID, _Transaction.TransactionID)
+            Dim Contact As Contact = _Contacts.Find(ContactList.FindEnum.ByContactID, FinancialEntity.EntityID)
+            Dim TransactionDetail As TransactionDetail = _TransactionDetails.Find(TransactionDetailList.FindEnum.ByTransactionID, _Transaction.TransactionID)
             sAddress = String.Empty
             ' Only non-vendor payees get an ID prefix and an address. The transaction's business
             ' address wins over the contact's home address.
-            If FinancialEntity.EntityGroup = FinancialEntity.EntityGroupEnum.EsNonVendor Then
+            If FinancialEntity.EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then
                If TransactionDetail IsNot Nothing Then
                   If TransactionDetail.BusinessAddress.Length > 0 Then
                      sAddress = TransactionDetail.BusinessAddress + vbCrLf + TransactionDetail.BusinessCity + ", " + TransactionDetail.BusinessState + " " + TransactionDetail.BusinessZipCode

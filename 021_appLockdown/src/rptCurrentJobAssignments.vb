@@ -18,8 +18,8 @@ Public Class rptCurrentJobAssignments
 
                 ' The pay grade and job lists are loaded here so that Detail_Format can look up
                 ' each row's grade and job.
-                _JobPayGrades.DBFind(True)
-                _Jobs.DBFind(True)
+                _JobPayGrades.DBFind(True, libLockdown.JobPayGradesList.DBFindEnum.All, Nothing)
+                _Jobs.DBFind(True, libLockdown.ResidentWorkerJobList.DBFindEnum.All, Nothing, Nothing)
                 Dim lsIDList = "("
                 For Each job In _JobAssignments
                     lsIDList &= (job.EntityID & ",")
@@ -125,7 +125,7 @@ Public Class rptCurrentJobAssignments
 
         ' FetchData sets -1 once the enumerator is exhausted.
         If Not _ResidentID = -1 Then
-            loAssignment = _JobAssignments.Find(libLockdown.JobAssignmentsList.FindEnum.JobAssignmentID, _JobAssignmentID)
+            loAssignment = _JobAssignments.Find(libLockdown.JobAssignmentsList.FindEnum.ByJobAssignmentID, _JobAssignmentID)
 
             If Not loAssignment Is Nothing Then
 
@@ -158,22 +158,22 @@ Public Class rptCurrentJobAssignments
 
                 ' A pay type with no case here prints a rate of zero with no suffix.
                 Select Case loPayGrade.PayType
-                Case libLockdown.JobPayGrade.PayTypes.Bonus
+                Case libLockdown.JobPayGrade.PayTypes.BonusOnly
                     lnPayRate = loPayGrade.PayRateBonusHourly
                     lsPayType = "/h"
-                Case libLockdown.JobPayGrade.PayTypes.Daily
+                Case libLockdown.JobPayGrade.PayTypes.DaysAssigned
                     lnPayRate = loPayGrade.PayRateDaily
                     lsPayType = "/d"
-                Case libLockdown.JobPayGrade.PayTypes.NonSalaryDay
+                Case libLockdown.JobPayGrade.PayTypes.DaysWorked
                     lnPayRate = loPayGrade.PayRateDaily
                     lsPayType = "/d"
-                Case libLockdown.JobPayGrade.PayTypes.Hourly
+                Case libLockdown.JobPayGrade.PayTypes.HoursWorked
                     lnPayRate = loPayGrade.PayRateHourly
                     lsPayType = "/h"
-                Case libLockdown.JobPayGrade.PayTypes.Monthly
+                Case libLockdown.JobPayGrade.PayTypes.MonthsAssigned
                     lnPayRate = loPayGrade.PayRateMonthly
                     lsPayType = "/mo"
-                Case libLockdown.JobPayGrade.PayTypes.NonSalary
+                Case libLockdown.JobPayGrade.PayTypes.MonthsOverrideable
                     lnPayRate = loPayGrade.PayRateMonthly
                     lsPayType = "/mo"
                 End Select

@@ -76,10 +76,10 @@ Public Class rptCustomerResHousingSubtotals
             _CustomerEntities.Clear()
             For Each invoice As libLockdown.Transaction In _Invoices
 
-                _InvoiceDetails.DBFind(False, InvoiceDetailList.DBFindEnum.eInvoiceDetailFindByInvoiceID, invoice.InvoiceID)
+                _InvoiceDetails.DBFind(False, InvoiceDetailList.DBFindEnum.ByInvoiceID, invoice.InvoiceID)
 
                 For Each Inv As InvoiceDetail In _InvoiceDetails
-                    _CustomerEntities.DBFind(False, FinancialEntityList.DBFindEnum.eFinancialEntityFindByVendorID, Inv.OrderEntityID)
+                    _CustomerEntities.DBFind(False, FinancialEntityList.DBFindEnum.EntityID, Inv.OrderEntityID)
                 Next
             Next
 

@@ -88,7 +88,7 @@ Public Class rptDailyCashDrawer
 
     Private Sub rptTransactions_ReportStart(sender As Object, e As EventArgs) Handles MyBase.ReportStart
         _iPageNumber = 0
-        _Users.DBFind(libLockdown.UserList.DBFindEnum.All, 0)
+        _Users.DBFind(libLockdown.UserList.DBFindEnum.AllUsers, 0)
         FormatHeader(ReportHeader)
         FormatPageFooter(PageFooter)
         FormatPageHeader(PageHeader)
@@ -217,7 +217,7 @@ Public Class rptDailyCashDrawer
                         _DailyCheckItems += 1
                         _TotalChecks += lAmount
                         _DailyTotalChecks += lAmount
-                    Case libLockdown.Transaction.AddTypeEnum.MyMoneyOrder
+                    Case libLockdown.Transaction.AddTypeEnum.MoneyOrder
                         _MoneyOrderItems += 1
                         _DailyMoneyOrderItems += 1
                         _TotalMoneyOrders += lAmount
@@ -245,7 +245,7 @@ Public Class rptDailyCashDrawer
                         _DailyCheckItems -= 1
                         _TotalChecks += lAmount
                         _DailyTotalChecks += lAmount
-                    Case libLockdown.Transaction.AddTypeEnum.MyMoneyOrder
+                    Case libLockdown.Transaction.AddTypeEnum.MoneyOrder
                         _MoneyOrderItems -= 1
                         _DailyMoneyOrderItems -= 1
                         _TotalMoneyOrders += lAmount

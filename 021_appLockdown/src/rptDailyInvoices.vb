@@ -68,7 +68,7 @@ Public Class rptDailyInvoices
         modReports.FormatPageFooter(Me.PageFooter)
         modReports.FormatPageHeader(Me.PageHeader)
 
-        _InvoiceDetails.DBFind(True, libLockdown.InvoiceDetailList.DBFindEnum.IO_FIND_ONETRAN_TYPECODE, 0, 0, _StartDate, _EndDate)
+        _InvoiceDetails.DBFind(True, libLockdown.InvoiceDetailList.DBFindEnum.All, 0, 0, _StartDate, _EndDate)
         ' Starts one day before StartDate because FetchData advances the date before each row, so
         ' the first row is StartDate itself.
         _CurrentDate = _StartDate.AddDays(-1)

@@ -56,8 +56,8 @@ Public Class rptDebitCardReleases
             ' replaces it before each Detail row.
             For Each _DebitRelease In _DebitReleases
                 ' Loads the posting and ACH transactions up front, so Detail can Find them by ID.
-                _Transactions.DBFind(False, TransactionList.DBFindEnum.eiTransactionID, _DebitRelease.TransactionID)
-                _Transactions.DBFind(False, TransactionList.DBFindEnum.eiTransactionID, _DebitRelease.ACHTransactionID)
+                _Transactions.DBFind(False, TransactionList.DBFindEnum.TransactionByID, _DebitRelease.TransactionID)
+                _Transactions.DBFind(False, TransactionList.DBFindEnum.TransactionByID, _DebitRelease.ACHTransactionID)
                 If _DebitRelease.ProxyName.Length = 0 Then
                     ' These are the same conditions Detail uses before it looks up a GUID. A GUID
                     ' missing from the lookup result hides its row, so both places must stay in
@@ -67,7 +67,7 @@ Public Class rptDebitCardReleases
             Next
 
             _Contacts = New ContactList
-            _Contacts.DBFind(ContactList.DBFindEnum.eiReleaseToContactIDList, _DebitReleases.BuildReleaseToContactIDList)
+            _Contacts.DBFind(ContactList.DBFindEnum.ByIDList, _DebitReleases.BuildReleaseToContactIDList)
 
             ' The web lookup runs only when some release needs it. Otherwise _CardGUIDs stays an
             ' empty Hashtable.
@@ -150,7 +150,7 @@ Public Class rptDebitCardReleases
 
 
         ' Let's get our person
-        fList.DBFind(True, FinancialEntityList.DBFindEnum.eiEntityID, _DebitRelease.EntityID)
+        fList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _DebitRelease.EntityID)
 
         If fList.Count > 0 Then
             fEntity = fList.Item(0)
@@ -231,7 +231,7 @@ Public Class rptDebitCardReleases
         If Not IsNothing(oContact) Then
             ' fEntity is Nothing when no entity was found, and then the contact's own name is
             ' used.
-            If oContact.Type = Contact.ContactType.ResidentRelated AndAlso Not IsNothing(fEntity) Then
+            If oContact.Type = Contact.ContactType.DisbursementContact AndAlso Not IsNothing(fEntity) Then
                 lblReleasedTo.Text = fEntity.Name
 
             Else

@@ -729,54 +729,54 @@ Public Class rptDepositDetails
 
             Select Case _Transaction.Type
 
-                Case libLockdown.Transaction.TransactionType.ePayment
+                Case libLockdown.Transaction.TransactionType.Add
                     Select Case _Transaction.AddType
                         ' Cash rows still add to _TotalCash and _TotalAmount. Only the line is
                         ' hidden.
-                        Case Transaction.AddTypeEnum.eCash
+                        Case Transaction.AddTypeEnum.Cash
                             Me.lblType.Text = "Cash"
                             _TotalCash += lsAmount
                             Me.Detail.Visible = False
-                        Case Transaction.AddTypeEnum.eCheck
+                        Case Transaction.AddTypeEnum.Check
                             Me.lblType.Text = "Check"
                             _TotalChecks += lsAmount
-                        Case Transaction.AddTypeEnum.eMoneyOrder
+                        Case Transaction.AddTypeEnum.MoneyOrder
                             Me.lblType.Text = "M.O."
                             _TotalMoneyOrders += lsAmount
-                        Case Transaction.AddTypeEnum.eImport
+                        Case Transaction.AddTypeEnum.Import
                             Me.lblType.Text = "Import"
                             _TotalImport += lsAmount
                         ' Settlement and payroll print as "Check" but keep their own totals,
                         ' matching their own groups and footers.
-                        Case Transaction.AddTypeEnum.eSettlement
+                        Case Transaction.AddTypeEnum.SettlementCheck
                             Me.lblType.Text = "Check"
                             _TotalSettlement += lsAmount
-                        Case Transaction.AddTypeEnum.ePayroll
+                        Case Transaction.AddTypeEnum.Payroll
                             Me.lblType.Text = "Check"
                             _TotalPayroll += lsAmount
                         Case Else
                             Me.lblType.Text = "Other"
                             _TotalOther += lsAmount
                     End Select
-                Case libLockdown.Transaction.TransactionType.ePaymentVoid
+                Case libLockdown.Transaction.TransactionType.AddVoid
                     Select Case _Transaction.AddType
-                        Case Transaction.AddTypeEnum.eCheck
+                        Case Transaction.AddTypeEnum.Check
                             Me.lblType.Text = "CheckVoid"
                             _TotalChecks += lsAmount
-                        Case Transaction.AddTypeEnum.eMoneyOrder
+                        Case Transaction.AddTypeEnum.MoneyOrder
                             Me.lblType.Text = "MOVoid"
                             _TotalMoneyOrders += lsAmount
-                        Case Transaction.AddTypeEnum.eImport
+                        Case Transaction.AddTypeEnum.Import
                             Me.lblType.Text = "ImportVoid"
                             _TotalImport += lsAmount
-                        Case Transaction.AddTypeEnum.eCash
+                        Case Transaction.AddTypeEnum.Cash
                             Me.lblType.Text = "CashVoid"
                             _TotalCash += lsAmount
                             Me.Detail.Visible = False
-                        Case Transaction.AddTypeEnum.eSettlement
+                        Case Transaction.AddTypeEnum.SettlementCheck
                             Me.lblType.Text = "CheckVoid"
                             _TotalSettlement += lsAmount
-                        Case Transaction.AddTypeEnum.ePayroll
+                        Case Transaction.AddTypeEnum.Payroll
                             Me.lblType.Text = "CheckVoid"
                             _TotalPayroll += lsAmount
                         Case Else
@@ -787,11 +787,11 @@ Public Class rptDepositDetails
 
                 ' Disbursements and their voids always add to _TotalCash and are hidden, whatever
                 ' their AddType.
-                Case libLockdown.Transaction.TransactionType.eDisbursement
+                Case libLockdown.Transaction.TransactionType.CashDisbursement
                     Me.lblType.Text = "CashDisb"
                     _TotalCash += lsAmount
                     Me.Detail.Visible = False
-                Case libLockdown.Transaction.TransactionType.eDisbursementVoid
+                Case libLockdown.Transaction.TransactionType.CashDisbursementVoid
                     Me.lblType.Text = "CashDisbV"
                     _TotalCash += lsAmount
                     Me.Detail.Visible = False
@@ -804,7 +804,7 @@ Public Class rptDepositDetails
 
             'Need to get the number
             '-----------------   
-            _TransactionDetails.DBFind(True, TransactionDetailList.DBFindEnum.eSearchByTransactionID, CObj(_Transaction.TransactionID))
+            _TransactionDetails.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, CObj(_Transaction.TransactionID))
             ' Only the first detail's item number is shown. With no details the column is blank.
             If _TransactionDetails.Count > 0 Then
                 Me.lblNumber.Text = _TransactionDetails.Item(0).AddItemNumber
@@ -818,13 +818,13 @@ Public Class rptDepositDetails
             ' This branch tests only AddType, so voided checks and money orders are counted here
             ' too. Settlement and payroll items are not counted here, even though they print as
             ' "Check".
-            If _Transaction.AddType = Transaction.AddTypeEnum.eMoneyOrder Or _Transaction.AddType = Transaction.AddTypeEnum.eCheck Then
+            If _Transaction.AddType = Transaction.AddTypeEnum.MoneyOrder Or _Transaction.AddType = Transaction.AddTypeEnum.Check Then
 
                 ' Starting at 0 makes the first occurrence of an amount store a count of 1. For
                 ' example, two checks of 25.00 give key 2500 with count 2.
                 Dim Value As Object = 0
 
-                If _Transaction.AddType = Transaction.AddTypeEnum.eMoneyOrder Then
+                If _Transaction.AddType = Transaction.AddTypeEnum.MoneyOrder Then
 
                     ' Money orders are counted in _DepositBreakdownCash and checks in
                     ' _DepositBreakdownChecks. Keys are Long cents, so a lookup with an Integer of
@@ -873,24 +873,24 @@ Public Class rptDepositDetails
             Me._Transaction = Me._TransactionEnumerator.Current
 
             Select Case _Transaction.AddType
-                Case libLockdown.Transaction.AddTypeEnum.eCash
+                Case libLockdown.Transaction.AddTypeEnum.Cash
                     ' The text set here is the group key and also the group heading. Two AddTypes
                     ' given the same text would merge into one group.
                     Me.Fields.Item("Type").Value = "Cash"
 
-                Case libLockdown.Transaction.AddTypeEnum.eCheck
+                Case libLockdown.Transaction.AddTypeEnum.Check
                     Me.Fields.Item("Type").Value = "Check"
 
-                Case libLockdown.Transaction.AddTypeEnum.eMoneyOrder
+                Case libLockdown.Transaction.AddTypeEnum.MoneyOrder
                     Me.Fields.Item("Type").Value = "Money Order"
 
-                Case libLockdown.Transaction.AddTypeEnum.eImport
+                Case libLockdown.Transaction.AddTypeEnum.Import
                     Me.Fields.Item("Type").Value = "Import"
 
-                Case libLockdown.Transaction.AddTypeEnum.eSettlement
+                Case libLockdown.Transaction.AddTypeEnum.SettlementCheck
                     Me.Fields.Item("Type").Value = "Settlement Check"
 
-                Case libLockdown.Transaction.AddTypeEnum.ePayroll
+                Case libLockdown.Transaction.AddTypeEnum.Payroll
                     Me.Fields.Item("Type").Value = "Payroll"
 
                 Case Else
@@ -989,37 +989,37 @@ Public Class rptDepositDetails
         ' This uses the saved type of the group that just ended, not _Transaction. Each case must
         ' show the total that Detail_Format fed for that AddType.
         Select Case _LastGroupType
-            Case libLockdown.Transaction.AddTypeEnum.eCash
+            Case libLockdown.Transaction.AddTypeEnum.Cash
                 lblGroupTotal.Text = MoneyFormat(_TotalCash)
                 lblCashHeader.Visible = True
                 lblTotalText.Border.TopStyle = GrapeCity.ActiveReports.BorderLineStyle.None
                 lblGroupTotal.Border.TopStyle = GrapeCity.ActiveReports.BorderLineStyle.None
 
-            Case libLockdown.Transaction.AddTypeEnum.eCheck
+            Case libLockdown.Transaction.AddTypeEnum.Check
                 lblGroupTotal.Text = MoneyFormat(_TotalChecks)
                 lblCashHeader.Visible = False
                 lblTotalText.Border.TopStyle = GrapeCity.ActiveReports.BorderLineStyle.Solid
                 lblGroupTotal.Border.TopStyle = GrapeCity.ActiveReports.BorderLineStyle.Solid
 
-            Case libLockdown.Transaction.AddTypeEnum.eMoneyOrder
+            Case libLockdown.Transaction.AddTypeEnum.MoneyOrder
                 lblGroupTotal.Text = MoneyFormat(_TotalMoneyOrders)
                 lblCashHeader.Visible = False
                 lblTotalText.Border.TopStyle = GrapeCity.ActiveReports.BorderLineStyle.Solid
                 lblGroupTotal.Border.TopStyle = GrapeCity.ActiveReports.BorderLineStyle.Solid
 
-            Case libLockdown.Transaction.AddTypeEnum.eImport
+            Case libLockdown.Transaction.AddTypeEnum.Import
                 lblGroupTotal.Text = MoneyFormat(_TotalImport)
                 lblCashHeader.Visible = False
                 lblTotalText.Border.TopStyle = GrapeCity.ActiveReports.BorderLineStyle.Solid
                 lblGroupTotal.Border.TopStyle = GrapeCity.ActiveReports.BorderLineStyle.Solid
 
-            Case libLockdown.Transaction.AddTypeEnum.eSettlement
+            Case libLockdown.Transaction.AddTypeEnum.SettlementCheck
                 lblGroupTotal.Text = MoneyFormat(_TotalSettlement)
                 lblCashHeader.Visible = False
                 lblTotalText.Border.TopStyle = GrapeCity.ActiveReports.BorderLineStyle.Solid
                 lblGroupTotal.Border.TopStyle = GrapeCity.ActiveReports.BorderLineStyle.Solid
 
-            Case libLockdown.Transaction.AddTypeEnum.ePayroll
+            Case libLockdown.Transaction.AddTypeEnum.Payroll
                 lblGroupTotal.Text = MoneyFormat(_TotalPayroll)
                 lblCashHeader.Visible = False
                 lblTotalText.Border.TopStyle = GrapeCity.ActiveReports.BorderLineStyle.Solid

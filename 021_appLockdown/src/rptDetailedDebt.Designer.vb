@@ -1,6 +1,6 @@
 Imports GrapeCity.ActiveReports.SectionReportModel
 
-<ComponentModel.DesignerGenerated>
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class rptDetailedDebt
 
     'NOTE: The following procedure is required by the ActiveReports Designer

@@ -17,7 +17,7 @@ Partial Public Class rptDirectDepositACHDetails
         ' Voided rows use WriteAmount instead of ClrAmount. Other bill types leave the total
         ' unchanged.
         If _Transaction.BillType = Transaction.BillTypeEnum.cRevenue Then
-            lstActiveRounds.DBFind(True, FinancialEntityList.DBFindEnum.cFindByPrimaryEntityString, _Transaction.SecEntityID)
+            lstActiveRounds.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _Transaction.SecEntityID)
 
             If _Transaction.IsVoided Then
                 lblAmount.Text = MoneyFormat(_Transaction.WriteAmount)
@@ -28,7 +28,7 @@ Partial Public Class rptDirectDepositACHDetails
             End If
 
         ElseIf _Transaction.BillType = Transaction.BillTypeEnum.cDisbursement Then
-            lstActiveRounds.DBFind(True, FinancialEntityList.DBFindEnum.cFindByPrimaryEntityString, _Transaction.PrimaryEntityID)
+            lstActiveRounds.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _Transaction.PrimaryEntityID)
 
             If _Transaction.IsVoided Then
                 lblAmount.Text = MoneyFormat(0 - _Transaction.WriteAmount)

@@ -41,7 +41,7 @@ Public Class rptDirectDepositCardTransactions
             _TransactionEnumerator = _Transactions.GetEnumerator
             ' Every row looks up its resident name and ID in this list, so the list is loaded once
             ' here rather than queried per row.
-            _Residents.DBFind(False, FinancialEntityList.DBFindEnum.eAllNoSort, 0)
+            _Residents.DBFind(False, FinancialEntityList.DBFindEnum.All, 0)
         End Set
     End Property
 
@@ -142,7 +142,7 @@ Public Class rptDirectDepositCardTransactions
 
             txtName.Text = resident.LastName.Trim & ", " & resident.FirstName.Trim & " " & resident.MiddleName.Trim & " " & resident.SurName.Trim
             'Check if transaction types are ACH or ACH voided...
-            If _Transaction.Type = Transaction.TypeEnum.eACH Then
+            If _Transaction.Type = Transaction.TransactionType.ACH Then
                 ' Only eACH rows use ACHs, so ACHs must be set before rendering whenever such rows
                 ' exist. The reference shown is the CheckNumber of the parent transaction.
                 Dim ACH As Transaction = ACHs.Find(_Transaction.ParentTransactionID)
@@ -157,7 +157,7 @@ Public Class rptDirectDepositCardTransactions
 
             ' A void is subtracted and shown negated whatever its BillType. For example, a 25.00
             ' deposit followed by its 25.00 void nets to 0.00 in the footer total.
-            If _Transaction.Type = Transaction.TypeEnum.eACHVoid Then
+            If _Transaction.Type = Transaction.TransactionType.ACHVoid Then
                 txtVoided.Text = "VOIDED: Trans ID #" & _Transaction.OrigTransactionID.ToString()
                 _Totals -= _Transaction.WriteAmount
                 lblAmount.Text = MoneyFormat(-_Transaction.WriteAmount)

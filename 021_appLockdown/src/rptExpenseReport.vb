@@ -907,12 +907,12 @@ Public Class rptExpenseReport
 
         ' These lists are passed to GetAccountSubGroupName to build the sub-account names printed
         ' in the headers and footers.
-        BankAccounts.DBFind(BankAccountList.DBFindEnum.IsDeleted, 0, True)
-        CashDrawers.DBFind(CashDrawerList.DBFindEnum.IsDeleted, 0, True)
-        SiteFunds.DBFind(True, FinancialEntityList.DBFindEnum.Type, 2)
-        Vendors.DBFind(True, FinancialEntityList.DBFindEnum.Type, 3)
-        CustomerSites.DBFind(True, FinancialEntityList.DBFindEnum.Type, 5)
-        Products.DBFind(True, ProductList.DBFindEnum.IsDeleted, 0)
+        BankAccounts.DBFind(BankAccountList.DBFindEnum.All, 0, True)
+        CashDrawers.DBFind(CashDrawerList.DBFindEnum.All, 0, True)
+        SiteFunds.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, 2)
+        Vendors.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, 3)
+        CustomerSites.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, 5)
+        Products.DBFind(True, ProductList.DBFindEnum.All, 0)
         If _bShowDetails Then
             AllEntities = New FinancialEntityList
             AllEntities.DBFind(True, FinancialEntityList.DBFindEnum.All, 0)
@@ -1147,7 +1147,7 @@ Public Class rptExpenseReport
                 ' The 9000 and 9001 rows add back what earlier Expense and Income rows moved out.
                 ' They only see adjustments from rows formatted before them, so those accounts
                 ' must come earlier in the account lists for the roll-up to be complete.
-                Case Account.AccountType.OtherExpense
+                Case Account.AccountType.Expense
                     If _Account.AccountNumber = 9000 Then
                         If _REAdjust.ContainsKey(_Account.SubAccountKey) Then
                             Balance += _REAdjust(_Account.SubAccountKey)
@@ -1220,7 +1220,7 @@ Public Class rptExpenseReport
             '   exclude total checking and savings accounts
             _Account = _AccountEnumerator.Current
             If _Account.AccountNumber <> 1999 And _Account.AccountNumber <> 2999 _
-            And _Account.Type <> Account.AccountType.Totals And _Account.Type <> Account.AccountType.Heading Then
+            And _Account.Type <> Account.AccountType.Inventory And _Account.Type <> Account.AccountType.CollectCommissary Then
                 bDone = True
                 Exit Do
             End If

@@ -119,7 +119,7 @@ Public Class rptFundSummary
             If _BankAccountID = 0 Then
                 Globals.GlobalSettings.BankAccounts.CopyInto(_BankAccounts.BaseDataset)
             Else
-                _BankAccounts.DBFind(BankAccountList.DBFindEnum.BankAccountID, _BankAccountID)
+                _BankAccounts.DBFind(BankAccountList.DBFindEnum.ByID, _BankAccountID)
             End If
         End Set
     End Property
@@ -1046,19 +1046,19 @@ Public Class rptFundSummary
                     ' Reset per bank account so that only this bank's commissary credits are moved
                     ' out of other income further down.
                     iCashOut = 0
-                    acct = _Accounts.Find(AccountList.AccountType.ResidentAcct, _Fund, Nothing, 0, bank.BankAccountID, False)
+                    acct = _Accounts.Find(AccountList.AccountType.LIAB_FUND_BALANCE, _Fund, Nothing, 0, bank.BankAccountID, False)
                     ' With no resident account for this fund at this bank, the bank is skipped
                     ' entirely. None of its other accounts count toward any column.
                     If acct Is Nothing Then Continue For
                     iStart += acct.Balance - _StartAcctChanges.GetBalanceChangeByID(acct.AccountID, acct.IsDebitBalance)
                     iEnd += acct.Balance - _AccountChanges.GetBalanceChangeByID(acct.AccountID, acct.IsDebitBalance)
-                    acct = _Accounts.Find(AccountList.AccountType.FundBalanceAcct, _Fund, Nothing, 0, bank.BankAccountID, False)
+                    acct = _Accounts.Find(AccountList.AccountType.EXPENSE_FUND_CASHRECEIPT, _Fund, Nothing, 0, bank.BankAccountID, False)
                     If acct IsNot Nothing Then
                         ' Fund balance and commissary balance accounts both feed the cash-in
                         ' column.
                         iCashIn += _StartAcctChanges.GetBalanceChangeByID(acct.AccountID, acct.IsDebitBalance) - _AccountChanges.GetBalanceChangeByID(acct.AccountID, acct.IsDebitBalance)
                     End If
-                    acct = _Accounts.Find(AccountList.AccountType.CommissaryBalanceAcct, _Fund, Nothing, 0, bank.BankAccountID, False)
+                    acct = _Accounts.Find(AccountList.AccountType.EXPENSE_FUND_ACHRECEIPT, _Fund, Nothing, 0, bank.BankAccountID, False)
                     If acct IsNot Nothing Then
                         iCashIn += _StartAcctChanges.GetBalanceChangeByID(acct.AccountID, acct.IsDebitBalance) - _AccountChanges.GetBalanceChangeByID(acct.AccountID, acct.IsDebitBalance)
                     End If
@@ -1067,7 +1067,7 @@ Public Class rptFundSummary
                         ' These accounts are matched by bank account, account number and the
                         ' fund's ledger reference, not through _Accounts.Find.
                         If ac.BankAccountID <> bank.BankAccountID Then Continue For
-                        If ac.AccountNumber <> AccountList.AccountType.CommissaryCreditAcct Then Continue For
+                        If ac.AccountNumber <> AccountList.AccountType.EXPENSE_RESIDENT_CREDITS Then Continue For
                         If ac.SubAccountKey <> _Fund.LedgerReference Then Continue For
                         iCashOut += _StartAcctChanges.GetBalanceChangeByID(ac.AccountID, ac.IsDebitBalance) - _AccountChanges.GetBalanceChangeByID(ac.AccountID, ac.IsDebitBalance)
                     Next
@@ -1075,19 +1075,19 @@ Public Class rptFundSummary
                     ' other income does not. Only the cross-column total stays the same.
                     iSalesIn += iCashOut
 
-                    acct = _Accounts.Find(AccountList.AccountType.SalesIncomeAcct, _Fund, Nothing, 0, bank.BankAccountID, False)
+                    acct = _Accounts.Find(AccountList.AccountType.EXPENSE_FUND_BANKCREDIT, _Fund, Nothing, 0, bank.BankAccountID, False)
                     If acct IsNot Nothing Then
                         iOtherIncome += _StartAcctChanges.GetBalanceChangeByID(acct.AccountID, acct.IsDebitBalance) - _AccountChanges.GetBalanceChangeByID(acct.AccountID, acct.IsDebitBalance)
                     End If
-                    acct = _Accounts.Find(AccountList.AccountType.GovernmentFeesAcct, _Fund, Nothing, 0, bank.BankAccountID, False)
+                    acct = _Accounts.Find(AccountList.AccountType.EXPENSE_FUND_COUNTERROR, _Fund, Nothing, 0, bank.BankAccountID, False)
                     If acct IsNot Nothing Then
                         iOtherIncome += _StartAcctChanges.GetBalanceChangeByID(acct.AccountID, acct.IsDebitBalance) - _AccountChanges.GetBalanceChangeByID(acct.AccountID, acct.IsDebitBalance)
                     End If
-                    acct = _Accounts.Find(AccountList.AccountType.LocalFeesAcct, _Fund, Nothing, 0, bank.BankAccountID, False)
+                    acct = _Accounts.Find(AccountList.AccountType.EXPENSE_FUND_XFER, _Fund, Nothing, 0, bank.BankAccountID, False)
                     If acct IsNot Nothing Then
                         iOtherIncome += _StartAcctChanges.GetBalanceChangeByID(acct.AccountID, acct.IsDebitBalance) - _AccountChanges.GetBalanceChangeByID(acct.AccountID, acct.IsDebitBalance)
                     End If
-                    acct = _Accounts.Find(AccountList.AccountType.RealizedGainLossAcct, _Fund, Nothing, 0, bank.BankAccountID, False)
+                    acct = _Accounts.Find(AccountList.AccountType.EXPENSE_FUND_PROFIT, _Fund, Nothing, 0, bank.BankAccountID, False)
                     If acct IsNot Nothing Then
                         iOtherIncome += _StartAcctChanges.GetBalanceChangeByID(acct.AccountID, acct.IsDebitBalance) - _AccountChanges.GetBalanceChangeByID(acct.AccountID, acct.IsDebitBalance)
                     End If
@@ -1099,32 +1099,32 @@ Public Class rptFundSummary
                     ' Separate out the commissary-specific credits
                     For Each ac As Account In Accounts
                         If ac.BankAccountID <> bank.BankAccountID Then Continue For
-                        If ac.AccountNumber <> AccountList.AccountType.CommissaryPayoutAcct Then Continue For
+                        If ac.AccountNumber <> AccountList.AccountType.INCOME_FUND_DISBURSE_RESCREDITS Then Continue For
                         If ac.SubAccountKey <> _Fund.LedgerReference Then Continue For
                         iResCredits += _StartAcctChanges.GetBalanceChangeByID(ac.AccountID, ac.IsDebitBalance) - _AccountChanges.GetBalanceChangeByID(ac.AccountID, ac.IsDebitBalance)
                     Next
 
-                    acct = _Accounts.Find(AccountList.AccountType.SalesExpenseAcct, _Fund, Nothing, 0, bank.BankAccountID, False)
+                    acct = _Accounts.Find(AccountList.AccountType.INCOME_FUND_DISBURSE_PROFIT, _Fund, Nothing, 0, bank.BankAccountID, False)
                     If acct IsNot Nothing Then
                         iOtherExpense += _StartAcctChanges.GetBalanceChangeByID(acct.AccountID, acct.IsDebitBalance) - _AccountChanges.GetBalanceChangeByID(acct.AccountID, acct.IsDebitBalance)
                     End If
-                    acct = _Accounts.Find(AccountList.AccountType.ExpenseVendorAcct, _Fund, Nothing, 0, bank.BankAccountID, False)
+                    acct = _Accounts.Find(AccountList.AccountType.INCOME_FUND_DISBURSE_CHECK, _Fund, Nothing, 0, bank.BankAccountID, False)
                     If acct IsNot Nothing Then
                         iOtherExpense += _StartAcctChanges.GetBalanceChangeByID(acct.AccountID, acct.IsDebitBalance) - _AccountChanges.GetBalanceChangeByID(acct.AccountID, acct.IsDebitBalance)
                     End If
-                    acct = _Accounts.Find(AccountList.AccountType.ExpenseGovAcct, _Fund, Nothing, 0, bank.BankAccountID, False)
+                    acct = _Accounts.Find(AccountList.AccountType.INCOME_FUND_DISBURSE_XFER, _Fund, Nothing, 0, bank.BankAccountID, False)
                     If acct IsNot Nothing Then
                         iOtherExpense += _StartAcctChanges.GetBalanceChangeByID(acct.AccountID, acct.IsDebitBalance) - _AccountChanges.GetBalanceChangeByID(acct.AccountID, acct.IsDebitBalance)
                     End If
-                    acct = _Accounts.Find(AccountList.AccountType.ExpenseSvcProvAcct, _Fund, Nothing, 0, bank.BankAccountID, False)
+                    acct = _Accounts.Find(AccountList.AccountType.INCOME_FUND_DISBURSE_BANKDEBIT, _Fund, Nothing, 0, bank.BankAccountID, False)
                     If acct IsNot Nothing Then
                         iOtherExpense += _StartAcctChanges.GetBalanceChangeByID(acct.AccountID, acct.IsDebitBalance) - _AccountChanges.GetBalanceChangeByID(acct.AccountID, acct.IsDebitBalance)
                     End If
-                    acct = _Accounts.Find(AccountList.AccountType.ExpenseIntervenAcct, _Fund, Nothing, 0, bank.BankAccountID, False)
+                    acct = _Accounts.Find(AccountList.AccountType.INCOME_FUND_DISBURSE_CASH, _Fund, Nothing, 0, bank.BankAccountID, False)
                     If acct IsNot Nothing Then
                         iOtherExpense += _StartAcctChanges.GetBalanceChangeByID(acct.AccountID, acct.IsDebitBalance) - _AccountChanges.GetBalanceChangeByID(acct.AccountID, acct.IsDebitBalance)
                     End If
-                    acct = _Accounts.Find(AccountList.AccountType.ExpenseOtherAcct, _Fund, Nothing, 0, bank.BankAccountID, False)
+                    acct = _Accounts.Find(AccountList.AccountType.INCOME_FUND_DISBURSE_ACH, _Fund, Nothing, 0, bank.BankAccountID, False)
                     If acct IsNot Nothing Then
                         iOtherExpense += _StartAcctChanges.GetBalanceChangeByID(acct.AccountID, acct.IsDebitBalance) - _AccountChanges.GetBalanceChangeByID(acct.AccountID, acct.IsDebitBalance)
                     End If

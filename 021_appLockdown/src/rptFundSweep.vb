@@ -599,7 +599,7 @@ Public Class rptFundSweep
         Call FormatPageFooter(PageFooter)
         Call FormatPageHeader(PageHeader)
         ' Funds are loaded once per run and serve every row's name lookup.
-        _Funds.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.ByEntityGroup, libLockdown.FinancialEntity.EntityGroupEnum.Fund)
+        _Funds.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityGroup, libLockdown.FinancialEntity.EntityGroupEnum.SiteFund)
     End Sub
 
     Private Sub PageHeader_Format(sender As Object, e As EventArgs) Handles PageHeader.Format

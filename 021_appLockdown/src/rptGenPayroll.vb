@@ -66,7 +66,7 @@ Public Class rptGenPayroll
             _Transactions = Value
             ' This reloads _Residents from the entity IDs in the transactions, so Residents must
             ' be assigned before Transactions.
-            _Residents.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.CriteriaList, _Transactions.BuildSecEntityIDList)
+            _Residents.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityIDList, _Transactions.BuildSecEntityIDList)
         End Set
     End Property
 
@@ -1284,7 +1284,7 @@ Public Class rptGenPayroll
                             ' example, 12 days at a daily rate of 500 give 6000, while 30 days
                             ' give MonthlyRate whatever the daily rate. Under monthly payroll,
                             ' Daily and MonthlyNoOvertime grades use the days formula.
-                            If (GlobalSettings.UserOptions.PayrollMethod = libLockdown.Transaction.PayrollType.Daily AndAlso _PayrollDetails.Item(0).DaysPaid <> 30) OrElse (GlobalSettings.UserOptions.PayrollMethod = libLockdown.Transaction.PayrollType.Monthly AndAlso (_PayGrade.PayType = libLockdown.JobPayGrade.PayTypes.Daily OrElse _PayGrade.PayType = libLockdown.JobPayGrade.PayTypes.MonthlyNoOvertime)) Then
+                            If (GlobalSettings.UserOptions.PayrollMethod = libLockdown.Transaction.PayrollType.Daily AndAlso _PayrollDetails.Item(0).DaysPaid <> 30) OrElse (GlobalSettings.UserOptions.PayrollMethod = libLockdown.Transaction.PayrollType.Monthly AndAlso (_PayGrade.PayType = libLockdown.JobPayGrade.PayTypes.DaysAssigned OrElse _PayGrade.PayType = libLockdown.JobPayGrade.PayTypes.MonthsAssigned)) Then
                                 lRegPay += _PayrollDetails.Item(0).DaysPaid * _PayrollDetails.Item(0).DailyRate
                             Else 'monthlys
                                 lRegPay += _PayrollDetails.Item(0).MonthlyRate

@@ -177,16 +177,16 @@ Public Class rptGeneralLedger
         FormatTextBoxAsCurrency(lblCRTotal)
         ' This keeps per-sub-account adjustments from an earlier run out of 9001.
         _UnrealREAdjust.Clear()
-        BankAccounts.DBFind(BankAccountList.DBFindEnum.AllBankAccounts, 0, True)
-        CashDrawers.DBFind(CashDrawerList.DBFindEnum.AllCashDrawers, 0, True)
-        SiteFunds.DBFind(True, FinancialEntityList.DBFindEnum.FinancialEntityBySpecifier, FinancialEntitySpecifier.SiteFund, False)
-        SiteFunds.DBFind(False, FinancialEntityList.DBFindEnum.FinancialEntityByID_And_Spcfr, 2, 1) 'put in owner name for vendor.
-        Vendors.DBFind(True, FinancialEntityList.DBFindEnum.FinancialEntityBySpecifier, FinancialEntitySpecifier.Vendor, False)
-        CustomerSites.DBFind(True, FinancialEntityList.DBFindEnum.FinancialEntityBySpecifier, FinancialEntitySpecifier.ResidentSite, False)
+        BankAccounts.DBFind(BankAccountList.DBFindEnum.All, 0, True)
+        CashDrawers.DBFind(CashDrawerList.DBFindEnum.All, 0, True)
+        SiteFunds.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.SiteFund, False)
+        SiteFunds.DBFind(False, FinancialEntityList.DBFindEnum.EntityGroupAndSubGroup, 2, 1) 'put in owner name for vendor.
+        Vendors.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Vendor, False)
+        CustomerSites.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.CustomerSite, False)
         Products.DBFind(True, ProductList.DBFindEnum.AllProducts, 0)
         If _bShowDetails Then
             AllEntities = New FinancialEntityList
-            AllEntities.DBFind(True, FinancialEntityList.DBFindEnum.AllEntities, 0)
+            AllEntities.DBFind(True, FinancialEntityList.DBFindEnum.All, 0)
         End If
         ' Since-date changes are loaded by account ID and by account number.
         If _bUseSinceDate Then
@@ -214,7 +214,7 @@ Public Class rptGeneralLedger
         End If
         ' SinceDate and StartDate bound both loads even when their Use flags are off.
         _Transactions.DBFind(TransactionList.DBFindEnum.InvoiceNumber_or_DateRange_or_MinAge, 0, 0, _StartDate, _SinceDate)
-        _JournalEntries.DBFind(JournalList.DBFindEnum.ModuleType_or_DateRange, 0, _StartDate, _SinceDate)
+        _JournalEntries.DBFind(JournalList.DBFindEnum.All, 0, _StartDate, _SinceDate)
     End Sub
     Private Sub PageHeader_Format(sender As Object, e As EventArgs) Handles PageHeader.Format
         lblTitlePerPage.Text = _sTitle
@@ -302,7 +302,7 @@ Public Class rptGeneralLedger
                 Else
                     _REAdjust += sglREChange
                 End If
-            ElseIf Account.Type = Account.AccountType.Revenue Then
+            ElseIf Account.Type = Account.AccountType.Income Then
                 sglREChange = Account.Balance - _StartAcctChanges.GetBalanceChangeByID(Account.AccountID, Account.IsDebitBalance)
                 If sglREChange = 0 Then
                     Exit Sub
@@ -319,7 +319,7 @@ Public Class rptGeneralLedger
                 Else
                     _REAdjust -= sglREChange
                 End If
-            ElseIf Account.Type = Account.AccountType.PseudoAccount Then
+            ElseIf Account.Type = Account.AccountType.Equity Then
                 If Account.AccountNumber = 9000 Then
                     Balance += _REAdjust
                 ElseIf Account.AccountNumber = 9001 Then
@@ -391,7 +391,7 @@ Public Class rptGeneralLedger
             ' Accounts 1999 and 2999 are never printed, nor are the LeaveBlank and IgnoreRecords
             ' types. Skipped rows do not reach the _Last* fields except as the outgoing account on
             ' a later pass.
-            If Not _Account.AccountNumber = 1999 And Not _Account.AccountNumber = 2999 And Not _Account.Type = Account.AccountType.LeaveBlank And Not _Account.Type = Account.AccountType.IgnoreRecords Then
+            If Not _Account.AccountNumber = 1999 And Not _Account.AccountNumber = 2999 And Not _Account.Type = Account.AccountType.CollectCommissary And Not _Account.Type = Account.AccountType.Inventory Then
                 bFound = True
                 Exit While
             End If
@@ -508,7 +508,7 @@ Public Class rptGeneralLedger
         If _LastAccountID Then
             ' The type name comes from the outgoing account, because _Account may already belong
             ' to the next type.
-            acct = _Accounts.Find(AccountList.FindEnum.ByAccountID, _LastAccountID)
+            acct = _Accounts.Find(AccountList.FindEnum.ByID, _LastAccountID)
         Else
             acct = _Account
         End If
@@ -605,7 +605,7 @@ Public Class rptGeneralLedger
             ' matches its use below.
             If (_JournalEntryCount > 0 OrElse (_ResidentEndBalance <> 0 AndAlso _ResidentStartBalance <> 0)) AndAlso _bShowDetails Then
                 ' Revenue and equity lines hide both balance columns.
-                If acct.Type = Account.AccountType.Revenue Or acct.Type = Account.AccountType.Equity Then
+                If acct.Type = Account.AccountType.Income Or acct.Type = Account.AccountType.Equity Then
                     lblHeader1BalanceDB.Visible = False
                     lblHeader1BalanceCR.Visible = False
                 Else

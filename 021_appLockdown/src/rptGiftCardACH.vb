@@ -46,7 +46,7 @@ Public Class rptGiftCardACH
 
     Private Sub DebitReleases_DetailFormat(sender As Object, e As EventArgs) Handles Detail.Format
         Dim oDetail As libLockdown.TransactionDetail
-        Dim oResident As libLockdown.Resident
+        Dim oResident As libLockdown.FinancialEntity
         Dim oOriginalDetail As libLockdown.TransactionDetail = Nothing
 
         Detail.Visible = True
@@ -54,7 +54,7 @@ Public Class rptGiftCardACH
         If Not _GCTransaction Is Nothing Then
             ' Looks up the detail row loaded by LoadDetailList. It supplies the ACH number and the
             ' depositor name.
-            oDetail = _GCTransactions.Details.Find(libLockdown.TransactionDetailList.FindEnum.enumGiftCardTransactionID, _GCTransaction.TransactionID)
+            oDetail = _GCTransactions.Details.Find(libLockdown.TransactionDetailList.FindEnum.ByTransactionID, _GCTransaction.TransactionID)
 
             Dim oResidents As New libLockdown.FinancialEntityList
 
@@ -63,7 +63,7 @@ Public Class rptGiftCardACH
             lblACHNumber.Text = oDetail.AchFundingTransID
 
             'Fill ID and Name fields based on the Resident ID associated with the debit
-            oResidents.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.enumSecEntityID, _GCTransaction.SecEntityID)
+            oResidents.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityID, _GCTransaction.SecEntityID)
             If oResidents.Count > 0 Then
                 oResident = oResidents(0)
 
@@ -72,7 +72,7 @@ Public Class rptGiftCardACH
             End If
 
             'Write the amount to the report and add amount to grand total 
-            If _GCTransaction.Type = libLockdown.TransactionType.enumDebitAdjustment Then
+            If _GCTransaction.Type = libLockdown.Transaction.TransactionType.enumDebitAdjustment Then
 
                 ' Debit adjustments are negated so they subtract from the grand total, e.g. a
                 ' WriteAmount of 2500 shows and adds -2500.
@@ -80,8 +80,8 @@ Public Class rptGiftCardACH
                 _GrandTotal += _GCTransaction.WriteAmount * -1
 
                 ' The original transaction's detail is needed only for the debit comment below.
-                _GCOriginalTransactionDetails.DBFind(False, libLockdown.TransactionDetailList.DBFindEnum.enumOrigTransactionID, _GCTransaction.OrigTransactionID)
-                oOriginalDetail = _GCOriginalTransactionDetails.Find(libLockdown.TransactionDetailList.FindEnum.enumGiftCardTransactionID, _GCTransaction.OrigTransactionID)
+                _GCOriginalTransactionDetails.DBFind(False, libLockdown.TransactionDetailList.DBFindEnum.ByTransactionID, _GCTransaction.OrigTransactionID)
+                oOriginalDetail = _GCOriginalTransactionDetails.Find(libLockdown.TransactionDetailList.FindEnum.ByTransactionID, _GCTransaction.OrigTransactionID)
 
             Else
                 _GrandTotal += _GCTransaction.WriteAmount
@@ -100,7 +100,7 @@ Public Class rptGiftCardACH
                 ' above.
                 Case _GCTransaction.IsVoided
                     lblComment.Text = "Voided Transaction"
-                Case _GCTransaction.Type = libLockdown.TransactionType.enumDebitAdjustment
+                Case _GCTransaction.Type = libLockdown.Transaction.TransactionType.enumDebitAdjustment
                     lblComment.Text = "Debit for voided transaction #" & oOriginalDetail.TransactionID & " on ACH #" & oOriginalDetail.AchFundingTransID
                 Case Else
                     lblComment.Text = "Deposited By: " & oDetail.DepositorName
@@ -161,7 +161,7 @@ Public Class rptGiftCardACH
         If _iPageNumber = 0 Then
             PageHeader.Visible = True
         Else
-            PageHeader.Visible = libLockdown.GlobalSettings.UserOptions.ShowReportHeaderFooter("")
+            PageHeader.Visible = libLockdown.Globals.GlobalSettings.UserOptions.ShowReportHeaderFooter("")
         End If
 
         ' The per-page title only appears from the second page on, where the report header title

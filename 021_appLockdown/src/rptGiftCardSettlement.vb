@@ -30,7 +30,7 @@ Partial Public Class rptGiftCardSettlement
             _TransactionEnumerator = _Transactions.GetEnumerator
             ' Loads the resident list once, so Detail_Format can look up each row's SecEntityID
             ' without a query per row.
-            _Residents.DBFind(False, FinancialEntityList.DBFindEnum.dbCID, 0)
+            _Residents.DBFind(False, FinancialEntityList.DBFindEnum.All, 0)
         End Set
     End Property
 
@@ -129,7 +129,7 @@ Partial Public Class rptGiftCardSettlement
                 txtACHID.Text = String.Empty
             End If
 
-            If _Transaction.Type = tTransactionType.VoidTransaction Then
+            If _Transaction.IsVoidTransaction() Then
                 txtVoided.Text = "VOIDED: Trans ID #" & _Transaction.OrigTransactionID.ToString
                 ' A void counts against the total. For example, a 50.00 deposit and its void show
                 ' as 50.00 and -50.00 and sum to 0.00.

@@ -714,7 +714,7 @@ Public Class rptGroupMoneyReceipt
                 lblSubtitle.Text = lblSubtitle.Text + "Credit Card"
             Case libLockdown.Transaction.AddTypeEnum.SettlementCheck
                 lblSubtitle.Text = lblSubtitle.Text + "Settlement Check"
-            Case libLockdown.Transaction.AddTypeEnum.PayrollCheck
+            Case libLockdown.Transaction.AddTypeEnum.Payroll
                 lblSubtitle.Text = lblSubtitle.Text + "Payroll"
             ' Any other type shows "Check #" only when a number is set. Otherwise the subtitle is
             ' reset to the date alone, dropping the trailing tabs.

@@ -75,19 +75,19 @@ Public Class rptGroupRelease
             _ReleaseTransactions = entityValue
 
             For Each objTransaction In entityValue
-                _Transactions.DBFind(False, libLockdown.TransactionList.DBFindEnum.dbFindTransactionID, objTransaction.TransactionID)
+                _Transactions.DBFind(False, libLockdown.TransactionList.DBFindEnum.TransactionByID, objTransaction.TransactionID)
             Next
 
             If _ShowReleases Then
                 ' ShowReleases and BankAccountID are read here, so set them before assigning
                 ' Transactions or the wrong filter and enumerator are chosen.
-                _Transactions.ActivateFilter("TransactionType = " & CStr(libLockdown.Transaction.TransactionTypes.ttESDraw), "TransactionID ASC")
+                _Transactions.ActivateFilter("TransactionType = " & CStr(libLockdown.Transaction.TransactionType.ttESDraw), "TransactionID ASC")
                 _TransactionEnumerator = CType(_Transactions.GetEnumerator(), libLockdown.TransactionList.TransactionsEnumerator)
             Else
-                _Transactions.ActivateFilter("TransactionType = " & CStr(libLockdown.Transaction.TransactionTypes.ttGroupBillPayment), "TransactionID ASC")
+                _Transactions.ActivateFilter("TransactionType = " & CStr(libLockdown.Transaction.TransactionType.PayGroup), "TransactionID ASC")
                 If BankAccountID <> 0 Then
                     For Each objTransaction In _Transactions
-                        _BillPaymentTransactions.DBFind(False, libLockdown.TransactionList.DBFindEnum.dbFindTransactionID, objTransaction.TransactionID)
+                        _BillPaymentTransactions.DBFind(False, libLockdown.TransactionList.DBFindEnum.TransactionByID, objTransaction.TransactionID)
                     Next
                     _BillPaymentTransactions.ActivateFilter("BankAccountID = " & CStr(_BankAccountID), "TransactionID ASC")
                     _TransactionEnumerator = CType(_BillPaymentTransactions.GetEnumerator(), libLockdown.TransactionList.TransactionsEnumerator)
@@ -179,9 +179,9 @@ Public Class rptGroupRelease
             lblVolSavings.Text = MoneyFormat(0)
             lblManSavings.Text = MoneyFormat(0)
 
-            If _Transaction.Type <> libLockdown.Transaction.TransactionTypes.ttBankCheck Then
+            If _Transaction.Type <> libLockdown.Transaction.TransactionType.Check Then
                 Detail.Visible = True
-                _Residents.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.dbFindEntity, _Transaction.PrimaryEntityID)
+                _Residents.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityID, _Transaction.PrimaryEntityID)
                 lblReceipt.Text = CStr(_Transaction.TransactionID)
                 lblAmount.ForeColor = Color.Black
                 txtComment.Text = _Residents.Item(0).DisplayName
@@ -238,7 +238,7 @@ Public Class rptGroupRelease
             eArgs.EOF = False
             _Transaction = _TransactionEnumerator.Current
 
-            _MoneyTransfers.DBFind(True, libLockdown.TransactionList.DBFindEnum.dbFindTransactionID, _Transaction.TransactionID)
+            _MoneyTransfers.DBFind(True, libLockdown.TransactionList.DBFindEnum.TransactionByID, _Transaction.TransactionID)
             ' The row is replaced by the first transaction the lookup returns for the same ID. If
             ' nothing is found, the enumerated transaction is kept.
             If _MoneyTransfers.Count > 0 Then _Transaction = _MoneyTransfers.Item(0)
@@ -256,10 +256,10 @@ Public Class rptGroupRelease
                 Release = _Transactions.Find(_Transaction.ParentTransactionID)
                 Draw = _ReleaseTransactions.Find(Release.ParentTransactionID)
                 AdditionalTransactions = New libLockdown.TransactionList
-                AdditionalTransactions.DBFind(True, libLockdown.TransactionList.DBFindEnum.dbFindTransactionID, Draw.TransactionID)
+                AdditionalTransactions.DBFind(True, libLockdown.TransactionList.DBFindEnum.TransactionByID, Draw.TransactionID)
                 ' Only savings transfers to the selected bank account count toward the split. If
                 ' none match, both savings amounts stay zero and the draw equals the write amount.
-                AdditionalTransactions.ActivateFilter("TransactionType = " & CStr(libLockdown.Transaction.TransactionTypes.SavingsTransfer) & " AND BankAccountID = " & CStr(_BankAccountID), "")
+                AdditionalTransactions.ActivateFilter("TransactionType = " & CStr(libLockdown.Transaction.TransactionType.SavingsXFER) & " AND BankAccountID = " & CStr(_BankAccountID), "")
 
                 If AdditionalTransactions.Count > 0 Then
                     For Each objTran In AdditionalTransactions

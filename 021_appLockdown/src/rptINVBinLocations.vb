@@ -59,7 +59,7 @@ Public Class rptINVBinLocations
         Set(value As libLockdown.FinancialEntityList)
             _Inventories = value
             For Each Inventory As libLockdown.FinancialEntity In _Inventories
-                _InvProducts.DBFind(True, libLockdown.InventoryProductList.DBFindEnum.InventoryID, Inventory.EntityID)
+                _InvProducts.DBFind(True, libLockdown.InventoryProductList.DBFindEnum.ByInventoryID, Inventory.EntityID)
             Next
         End Set
         Get
@@ -589,7 +589,7 @@ Public Class rptINVBinLocations
         If _ProductEnumerator.MoveNext Then
             eArgs.EOF = False
             _Product = _ProductEnumerator.Current()
-            _InvProduct = _InvProducts.Find(libLockdown.InventoryProductList.FindEnum.ProductID, _Product.ProductID)
+            _InvProduct = _InvProducts.Find(libLockdown.InventoryProductList.FindEnum.ByProductID, _Product.ProductID)
         Else
             eArgs.EOF = True
             _Product = Nothing

@@ -33,10 +33,10 @@ Public Class rptINVCustBillofLading
             ' previous invoice tells whether the display-ID search found rows for this invoice; if
             ' not, the plain invoice ID is tried.
             For Each trans In _Invoices
-                _CustomerEntities.DBFind(False, CustomerEntityList.DBFindEnum.InventoryID, trans.TransactionID)
-                _InvoiceDetails.DBFind(False, libLockdown.InventoryDetailList.DBFindEnum.DisplayInvoiceID, trans.TransactionID)
+                _CustomerEntities.DBFind(False, CustomerEntityList.DBFindEnum.ByTransactionID, trans.TransactionID)
+                _InvoiceDetails.DBFind(False, libLockdown.InventoryDetailList.DBFindEnum.ByTransactionID, trans.TransactionID)
                 If _InvoiceDetails.Count = iLast Then
-                    _InvoiceDetails.DBFind(False, libLockdown.InventoryDetailList.DBFindEnum.InvoiceID, trans.TransactionID)
+                    _InvoiceDetails.DBFind(False, libLockdown.InventoryDetailList.DBFindEnum.ByTransactionID, trans.TransactionID)
                 End If
                 iLast = _InvoiceDetails.Count
             Next
@@ -44,7 +44,7 @@ Public Class rptINVCustBillofLading
             ' A resident with several invoices has several CustomerEntity rows; only the first row
             ' per SSNString is copied, so each resident prints once.
             For Each resident In _CustomerEntities
-                Dim foundResident As CustomerEntity = _Residents.Find(CustomerEntityList.FindEnum.SSNString, resident.SSNString)
+                Dim foundResident As CustomerEntity = _Residents.Find(CustomerEntityList.FindEnum.BySSNString, resident.SSNString)
                 If foundResident Is Nothing Then
                     _CustomerEntities.CopyInto(_Residents.BaseDataset, "CustomerEntityID = " & resident.CustomerEntityID, DataViewRowState.CurrentRows)
                 End If
@@ -132,7 +132,7 @@ Public Class rptINVCustBillofLading
     End Sub
 
 	Private Sub LoadResidentPhoto()
-		_PhotoResidents.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.SSNString, _Resident.SSNString)
+		_PhotoResidents.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.ResidentIDString, _Resident.SSNString)
 		Dim resident As FinancialEntity
 		If _PhotoResidents.Count > 0 Then
 			resident = _PhotoResidents.Item(0)
@@ -152,9 +152,9 @@ Public Class rptINVCustBillofLading
 				Else
 					'Can't access photos on shared network drive so must access them from SharedDocument table
 					If resident.PhotoFile.Length > 0 Then
-						picResident.Image = New System.Drawing.Bitmap(SharedDocument.GetDataByNameAndType(resident.PhotoFile, SharedDocument.FileTypes.Photo))
+						picResident.Image = New System.Drawing.Bitmap(SharedDocument.GetDataByNameAndType(resident.PhotoFile, SharedDocument.FileTypes.PhotoFolder))
 					Else
-						picResident.Image = New System.Drawing.Bitmap(SharedDocument.GetDataByNameAndType(resident.BookingID & ".jpg", SharedDocument.FileTypes.Photo))
+						picResident.Image = New System.Drawing.Bitmap(SharedDocument.GetDataByNameAndType(resident.BookingID & ".jpg", SharedDocument.FileTypes.PhotoFolder))
 					End If
 				End If
 			End If

@@ -67,10 +67,10 @@ Public Class rptINVCustGroupSales
             _InvoiceDetails.Clear()
             For Each Order As libLockdown.Transaction In _Invoices
 
-                _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.fiTransactionID, Order.TransactionID)
+                _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.ByTransactionID, Order.TransactionID)
             Next
 
-            Products.DBFind(True, ProductList.DBFindEnum.fiAll, 0)
+            Products.DBFind(True, ProductList.DBFindEnum.All, 0)
         End Set
         Get
             Return _Invoices

@@ -180,7 +180,7 @@ Partial Public Class rptINVCustInvoiceProducts
 
             'Pick up all inventory rows for the transactions on the invoice
             For Each _Invoice As Transaction In _Invoices
-                _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.FromTransaction, _Invoice.TransactionID)
+                _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.ByTransactionID, _Invoice.TransactionID)
             Next
         End Set
     End Property

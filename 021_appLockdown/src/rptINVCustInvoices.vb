@@ -36,7 +36,7 @@ Public Class rptINVCustInvoices
       _TransactionEnumerator = _Transactions.GetEnumerator
       ' Customers are loaded once here, so that each detail row can find its name without its own
       ' lookup.
-      _Customers.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.AllRecords, libLockdown.FinancialEntity.EntityGroupEnum.Customer)
+      _Customers.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityGroup, libLockdown.FinancialEntity.EntityGroupEnum.Customer)
     End Set
   End Property
 
@@ -91,7 +91,7 @@ Public Class rptINVCustInvoices
     If _iPageNumber = 0 Then
       PageHeader.Visible = True
     Else
-      PageHeader.Visible = UserOptions.ShowReportHeaderFooter
+      PageHeader.Visible = GlobalSettings.UserOptions.ShowReportHeaderFooter
     End If
 
     ' The report header already shows the title on page 1, so the per-page title only appears from

@@ -164,13 +164,13 @@ Public Class rptINVCustomerCredits
 				Else
 					sWhere = "Type=5"
 				End If
-				oInventoryDetailList.DBFind(True, InventoryDetailList.DBFindEnum.TransactionID, _Transaction.TransactionID)
+				oInventoryDetailList.DBFind(True, InventoryDetailList.DBFindEnum.ByTransactionID, _Transaction.TransactionID)
 				oInventoryDetailList.ActivateFilter(sWhere, "", DataViewRowState.CurrentRows)
 				For Each oInventoryDetail In oInventoryDetailList
-					oProductList.DBFind(True, ProductList.DBFindEnum.ProductID, oInventoryDetail.ProductID)
+					oProductList.DBFind(True, ProductList.DBFindEnum.ByProductID, oInventoryDetail.ProductID)
 					If oProductList.Count > 0 Then
 						oProduct = oProductList(0)
-						oInventoryProductList.DBFind(True, InventoryProductList.DBFindEnum.ProductID, oProduct.ProductID)
+						oInventoryProductList.DBFind(True, InventoryProductList.DBFindEnum.ByProductID, oProduct.ProductID)
 						' Cost comes from the product's inventory record for the transaction's own
 						' inventory.
 						oInventoryProductList.ActivateFilter("InventoryID = " & _Transaction.InventoryID, "", DataViewRowState.CurrentRows)
@@ -197,11 +197,11 @@ Public Class rptINVCustomerCredits
 									Dim oKitProducts As KitProducts
 									Dim kitProduct As Product
 
-									productsList.DBFind(True, ProductList.DBFindEnum.ActiveState, 0)
+									productsList.DBFind(True, ProductList.DBFindEnum.AllActiveProducts, 0)
 
-									oKitProductsList.DBFind(KitProductsList.DBFindEnum.ProductID, oProduct.ProductID)
+									oKitProductsList.DBFind(KitProductsList.DBFindEnum.ByKitID, oProduct.ProductID)
 									For Each oKitProducts In oKitProductsList
-										kitProduct = productsList.Find(ProductList.FindEnum.ProductID, oKitProducts.PartProductID)
+										kitProduct = productsList.Find(ProductList.FindEnum.ByProductID, oKitProducts.PartProductID)
 										' Kit cost is the returned quantity times last cost times
 										' the part quantity. For example, 2 returned × 150 × 3
 										' parts = 900.

@@ -1527,7 +1527,7 @@ Public Class rptINVCustomerInvoice
                 'insert the site logo
                 picInvoiceLogo.Image = Image.FromFile(Globals.GlobalSettings.UserOptions.InvoiceLogoPath)
             ElseIf Globals.GlobalSettings.StationConfig.AllowSharedFolders AndAlso Globals.GlobalSettings.UserOptions.InvoiceLogoPath <> "" Then
-                Dim imageStream As Stream = SharedDocument.GetDataByNameAndTypeAndPriority(SharedDocument.GenericTemplateFileNames.InvoiceLogoImage, SharedDocument.FileTypes.ImageFile, Globals.GlobalSettings.UserOptions.InvoiceLogoPathPriority)
+                Dim imageStream As Stream = SharedDocument.GetDataByNameAndTypeAndPriority(SharedDocument.GenericTemplateFileNames.InvoiceLogoImage, SharedDocument.FileTypes.GenericTemplate, Globals.GlobalSettings.UserOptions.InvoiceLogoPathPriority)
 
                 If modGeneral.IsValidImage(imageStream) Then
                     ' An image made with Image.FromStream needs its stream to stay open while the
@@ -1538,7 +1538,7 @@ Public Class rptINVCustomerInvoice
             End If
 
             'Get customer Detail first
-            siteFEs.DBFind(True, FinancialEntityList.DBFindEnum.ByFinancialEntityID, invoice.PrimaryEntityID)
+            siteFEs.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, invoice.PrimaryEntityID)
             If siteFEs.Count > 0 Then
                 resSiteFE = siteFEs(0)
                 lblCustomerName.Text = resSiteFE.DisplayName
@@ -1551,7 +1551,7 @@ Public Class rptINVCustomerInvoice
                 End If
 
                 'need pricelist object to pass in to GetCorrectPriceWeb function
-                pricelists.DBFind(PriceListList.DBFindEnum.ByPricelistID, _CustomerDetail.PriceListID)
+                pricelists.DBFind(PriceListList.DBFindEnum.ByID, _CustomerDetail.PriceListID)
                 If pricelists.Count() > 0 Then
                     CustomerPriceList = pricelists.Item(0)
                 End If
@@ -1574,7 +1574,7 @@ Public Class rptINVCustomerInvoice
             Else
                 Dim resContacts As New ContactList()
 
-                resContacts.DBFind(ContactList.DBFindEnum.ByContactID, _CustomerDetail.RemitContactID)
+                resContacts.DBFind(ContactList.DBFindEnum.ByID, _CustomerDetail.RemitContactID)
 
                 ' If the stored contact ID no longer matches a contact, the site's primary contact
                 ' is used.
@@ -1763,7 +1763,7 @@ Public Class rptINVCustomerInvoice
                 ' returns nothing.
                 _Details.DBFind(True, InventoryDetailList.DBFindEnum.ByTransactionID, Invoices(CInt(_iIndex)).TransactionID)
             Else
-                _Details.DBFind(True, InventoryDetailList.DBFindEnum.ByTransactionSortSequence, Invoices(CInt(_iIndex)).TransactionID)
+                _Details.DBFind(True, InventoryDetailList.DBFindEnum.ByTransactionID, Invoices(CInt(_iIndex)).TransactionID)
                 If _Details.Count < 1 Then _Details.DBFind(True, InventoryDetailList.DBFindEnum.ByTransactionID, Invoices(CInt(_iIndex)).TransactionID)
             End If
 
@@ -1895,7 +1895,7 @@ Public Class rptINVCustomerInvoice
             Dim CreditIdList As String = _Details.BuildIDList(InventoryDetailList.IDListTypeEnum.CreditReference)
 
             Dim creditInvoices As New TransactionList
-            creditInvoices.DBFind(True, TransactionList.DBFindEnum.ByTransactionIDList, CreditIdList)
+            creditInvoices.DBFind(True, TransactionList.DBFindEnum.TransactionIDInList, CreditIdList)
 
             For Each _InvDetail In _Details
                 Dim creditTrans As Transaction = creditInvoices.Find(_InvDetail.TransactionID)
@@ -1993,7 +1993,7 @@ Public Class rptINVCustomerInvoice
         WholesaleTotal += CLng(inventoryDeet.VendorPrice * inventoryDeet.QtyOrdered)
 
         ' remove this price item from the sales and tax totals
-        If inventoryDeet.Type = InventoryDetail.InventoryDetailType.Misc Then
+        If inventoryDeet.Type = InventoryDetail.InventoryDetailType.Unspecified Then
             ' A Misc detail on a taxable price list takes its taxes straight from the detail. If
             ' any of the four taxes is nonzero, its whole subtotal counts as taxable sales.
             ' Otherwise the subtotal counts as exempt.

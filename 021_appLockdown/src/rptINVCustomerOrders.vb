@@ -633,7 +633,7 @@ Public Class rptINVCustomerOrders
         lblName.Text = _Customer.Name
 
         ' Loads this customer's transactions between the current date and MaxDayDate of that date.
-        _tmpInvoices.DBFind(TransactionList.DBFindEnum.Find_ByFromTo, _Customer.EntityID, 0, _CurrentDate, MaxDayDate(_CurrentDate))
+        _tmpInvoices.DBFind(TransactionList.DBFindEnum.CustomerInvoicesPostedByEntityID, _Customer.EntityID, 0, _CurrentDate, MaxDayDate(_CurrentDate))
 
         Dim index As Integer = 0
 
@@ -644,7 +644,7 @@ Public Class rptINVCustomerOrders
             If Not tmpTrans.IsVoided And tmpTrans.WriteAmount >= 0 Then
                 ' The same list is refilled for each transaction, so its Count must be read
                 ' straight after this call.
-                _tmpCustomerEntities.DBFind(True, CustomerEntityList.DBFindEnum.FindByTransactionID, tmpTrans.TransactionID)
+                _tmpCustomerEntities.DBFind(True, CustomerEntityList.DBFindEnum.ByTransactionID, tmpTrans.TransactionID)
                 index += _tmpCustomerEntities.Count
             End If
         Next

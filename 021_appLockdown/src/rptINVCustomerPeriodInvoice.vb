@@ -80,10 +80,10 @@ Public Class rptINVCustomerPeriodInvoice
         ' The order of these loads matters. Price lists are found by the IDs on the customer
         ' details, and product prices by the IDs of those price lists.
         CustomerInvoices.LoadDetailList() 'Pull all the transaction details (CA119 #1811)
-        _CustomerDetails.DBFind(libLockdown.CustomerDetailList.DBFindEnum.FindByEntityIDs, _Customers.BuildEntityIDListString)
-        _CustomerContacts.DBFind(libLockdown.ContactList.DBFindEnum.FindByEntityIDs, _Customers.BuildEntityIDListString)
-        _PriceLists.DBFind(PriceListList.DBFindEnum.FindByPriceListIDs, _CustomerDetails.BuildList(libLockdown.CustomerDetailList.BuildListEnum.PriceListID))
-        _ProductPrices.DBFind(libLockdown.ProductPriceList.DBFindEnum.FindByPriceListIDs, _PriceLists.BuildList(libLockdown.PriceListList.BuildListEnum.PriceListID))
+        _CustomerDetails.DBFind(libLockdown.CustomerDetailList.DBFindEnum.ByEntityIDList, _Customers.BuildEntityIDListString)
+        _CustomerContacts.DBFind(libLockdown.ContactList.DBFindEnum.EntityIDList, _Customers.BuildEntityIDListString)
+        _PriceLists.DBFind(PriceListList.DBFindEnum.ByIDList, _CustomerDetails.BuildList(libLockdown.CustomerDetailList.BuildListEnum.PriceListID))
+        _ProductPrices.DBFind(libLockdown.ProductPriceList.DBFindEnum.ByPriceListIDList, _PriceLists.BuildList(libLockdown.PriceListList.BuildListEnum.PriceListID))
     End Sub
 
     Private Sub ReportHeader_Format(ByVal sender As Object, ByVal e As EventArgs) Handles ReportHeader.Format
@@ -114,7 +114,7 @@ Public Class rptINVCustomerPeriodInvoice
             picInvoiceLogo.Image = Image.FromFile(GlobalSettings.UserOptions.InvoiceLogoPath(""))
         ElseIf GlobalSettings.StationConfig.AllowSharedFolders AndAlso
         GlobalSettings.UserOptions.InvoiceLogoPath("") <> "" Then
-            Dim sImage As Stream = SharedDocument.GetDataByNameAndTypeAndPriority(SharedDocument.GenericTemplateFileNames.InvoiceLogoImage, SharedDocument.FileTypes.Image, GlobalSettings.UserOptions.InvoiceLogoPathPriority)
+            Dim sImage As Stream = SharedDocument.GetDataByNameAndTypeAndPriority(SharedDocument.GenericTemplateFileNames.InvoiceLogoImage, SharedDocument.FileTypes.GenericTemplate, GlobalSettings.UserOptions.InvoiceLogoPathPriority)
             If IsValidImage(sImage) Then
                 picInvoiceLogo.Image = Image.FromStream(sImage)
             End If
@@ -124,7 +124,7 @@ Public Class rptINVCustomerPeriodInvoice
         If CustomerDetail IsNot Nothing Then
             ' PriceList is set only when CustomerDetail exists. The hybrid branch below relies on
             ' this when it calls CustomerDetail methods.
-            PriceList = _PriceLists.Find(PriceListList.FindEnum.FindByPriceListID, CustomerDetail.PriceListID)
+            PriceList = _PriceLists.Find(PriceListList.FindEnum.ByID, CustomerDetail.PriceListID)
         End If
         lblCustomerName.Text = _Customer.DisplayName
         Dim RemitTo As Contact
@@ -182,7 +182,7 @@ Public Class rptINVCustomerPeriodInvoice
                     Dim ItemTaxTotal As Double = 0
                     'Going with plain numbers for the totals.  This is a hybrid.
                     For Each tempInvoiceDetailItem In _InventoryDetails
-                        If tempInvoiceDetailItem.Type = InventoryDetail.InventoryDetailType.AccountsReceivable Then
+                        If tempInvoiceDetailItem.Type = InventoryDetail.InventoryDetailType.InventorySale Then
                             ' The third accumulator takes the resident total amount as is; only
                             ' the subtotal and tax are split out below.
                             DetailTotal += tempInvoiceDetailItem.ResidentTotalAmount
@@ -197,7 +197,7 @@ Public Class rptINVCustomerPeriodInvoice
                             Dim TaxThree As Double = 0
                             Dim TaxFour As Double = 0
                             Dim TaxExempt As Double = 0
-                            Dim ProductPrice As ProductPrice = _ProductPrices.Find(ProductPriceList.FindEnum.FindByProductIDAndPriceListID, tempInvoiceDetailItem.ProductID, PriceList.PriceListID)
+                            Dim ProductPrice As ProductPrice = _ProductPrices.Find(ProductPriceList.FindEnum.ByProductIDAndPriceList, tempInvoiceDetailItem.ProductID, PriceList.PriceListID)
                             ' Collect invoices are tested against the web tax flags and the web
                             ' base-price split; other invoices use the regular flags and split.
                             If tempCustomerInvoice.Detail.IsCollect Then
@@ -277,7 +277,7 @@ Public Class rptINVCustomerPeriodInvoice
             ' The invoice filter left active here is what Detail_Format iterates, so each page
             ' sees only this customer's invoices.
             CustomerInvoices.ActivateFilter("PrimaryEntityID = " & _Customer.EntityID, "", DataViewRowState.CurrentRows)
-            _InventoryDetails.DBFind(True, InventoryDetailList.DBFindEnum.FindByInvoiceTransactionIDs, CustomerInvoices.BuildTransactionIDList)
+            _InventoryDetails.DBFind(True, InventoryDetailList.DBFindEnum.InventorySaleDetailsByTransactionIDInList, CustomerInvoices.BuildTransactionIDList)
             _InventoryDetails.DBFind(False, libLockdown.InventoryDetailList.DBFindEnum.FindByCreditTransactionIDs, CustomerInvoices.BuildTransactionIDList)
         Else
             eArgs.EOF = True

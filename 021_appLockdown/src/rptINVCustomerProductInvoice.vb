@@ -1310,11 +1310,11 @@ Public Class rptINVCustomerProductInvoice
 
         ' Each load is keyed on IDs from the list loaded before it (invoices, then customers, then
         ' details, then price lists, then prices), so the order cannot change.
-        _Customers.DBFind(True, FinancialEntityList.DBFindEnum.LoadForInvoiceReports, _Invoices.BuildPrimaryEntityIDList)
-        _CustomerContacts.DBFind(ContactList.DBFindEnum.LoadFromFinancialEntityID, _Customers.BuildEntityIDListString)
-        _CustomerDetails.DBFind(True, CustomerDetailList.DBFindEnum.LoadFromIDList, _Customers.BuildEntityIDListString)
-        _PriceLists.DBFind(True, PriceListList.DBFindEnum.LoadByIDList, _CustomerDetails.BuildList(CustomerDetailList.BuildListEnum.bePriceListID), True)
-        _ProductPrices.DBFind(ProductPriceList.DBFindEnum.LoadByPriceListIDList, _PriceLists.BuildList(PriceListList.BuildListEnum.bePriceListID))
+        _Customers.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, _Invoices.BuildPrimaryEntityIDList)
+        _CustomerContacts.DBFind(ContactList.DBFindEnum.EntityIDList, _Customers.BuildEntityIDListString)
+        _CustomerDetails.DBFind(True, CustomerDetailList.DBFindEnum.ByEntityIDList, _Customers.BuildEntityIDListString)
+        _PriceLists.DBFind(True, PriceListList.DBFindEnum.ByIDList, _CustomerDetails.BuildList(CustomerDetailList.BuildListEnum.PriceListID), True)
+        _ProductPrices.DBFind(ProductPriceList.DBFindEnum.ByPriceListIDList, _PriceLists.BuildList(PriceListList.BuildListEnum.PriceListID))
 
 
     End Sub
@@ -1335,7 +1335,7 @@ Public Class rptINVCustomerProductInvoice
         If GlobalSettings.StationConfig.AllowSharedFolders AndAlso GlobalSettings.UserOptions.InvoiceLogoPath("") <> "" AndAlso IsValidImage(GlobalSettings.UserOptions.InvoiceLogoPath("")) Then
             picInvoiceLogo.Image = System.Drawing.Image.FromFile(GlobalSettings.UserOptions.InvoiceLogoPath(""))
         ElseIf GlobalSettings.StationConfig.AllowSharedFolders AndAlso GlobalSettings.UserOptions.InvoiceLogoPath("") <> "" Then
-            LogoStream = SharedDocument.GetDataByNameAndTypeAndPriority(SharedDocument.GenericTemplateFileNames.InvoiceLogoImage, SharedDocument.FileTypes.Image, GlobalSettings.UserOptions.InvoiceLogoPathPriority())
+            LogoStream = SharedDocument.GetDataByNameAndTypeAndPriority(SharedDocument.GenericTemplateFileNames.InvoiceLogoImage, SharedDocument.FileTypes.GenericTemplate, GlobalSettings.UserOptions.InvoiceLogoPathPriority())
             If IsValidImage(LogoStream) Then
                 picInvoiceLogo.Image = System.Drawing.Image.FromStream(LogoStream)
             End If
@@ -1460,7 +1460,7 @@ Public Class rptINVCustomerProductInvoice
         If CustomerFE IsNot Nothing Then
             lblCustomerName.Text = CustomerFE.DisplayName
             _CustomerDetail = _CustomerDetails.Find(CustomerFE.EntityID)
-            CurrentPriceList = _PriceLists.Find(PriceListList.FindEnum.LoadForIDList, _CustomerDetail.PriceListID)
+            CurrentPriceList = _PriceLists.Find(PriceListList.FindEnum.ByID, _CustomerDetail.PriceListID)
         Else
             lblSiteInvoice.Text = ""
             lblCustomerName.Text = ""
@@ -1519,7 +1519,7 @@ Public Class rptINVCustomerProductInvoice
                     ' into this subtotal.
                     TotalpagesCredit = 0
 
-                    Dim ProductPrice As ProductPrice = _ProductPrices.Find(ProductPriceList.FindEnum.LoadForProductListIDPriceList, _Product.ProductID, CurrentPriceList.PriceListID)
+                    Dim ProductPrice As ProductPrice = _ProductPrices.Find(ProductPriceList.FindEnum.ByProductIDAndPriceList, _Product.ProductID, CurrentPriceList.PriceListID)
 
                     _InventoryDetails.GetResidentTotalsPerProductCalculateTax("ProductID = " & _Product.ProductID, ResidentTotal, Qty, Msvo, Mwap, Mschedule, Mdd, 0, TotalpagesCredit, ProductPrice, _Invoice.Detail.IsCollect, _CustomerDetail, ProductSubTotal, Amount, UnitPrice, ProductTax, ResidentTaxAmt)
                     ' The line subtotal is the credit plus the product subtotal. The line tax is
@@ -1631,21 +1631,21 @@ Public Class rptINVCustomerProductInvoice
                 ' Invoices posted before the upgrade date only have not-collected detail rows.
                 ' Later ones try collected rows first and fall back when none exist.
                 If _Invoice.DatePosted < GlobalSettings.UserOptions.Version5UpgradeDate Then
-                    _InventoryDetails.DBFind(True, InventoryDetailList.DBFindEnum.LoadDetailForTransactionIDAndProductIDNotColleted, _Invoice.TransactionID)
+                    _InventoryDetails.DBFind(True, InventoryDetailList.DBFindEnum.ByTransactionID, _Invoice.TransactionID)
 
                 Else
 
-                    _InventoryDetails.DBFind(True, InventoryDetailList.DBFindEnum.LoadDetailForTransactionIDAndProductIDCollected, _Invoice.TransactionID)
+                    _InventoryDetails.DBFind(True, InventoryDetailList.DBFindEnum.ResidentSaleDetailsByTransactionID, _Invoice.TransactionID)
 
                     If _InventoryDetails.Count < 1 Then
-                        _InventoryDetails.DBFind(True, InventoryDetailList.DBFindEnum.LoadDetailForTransactionIDAndProductIDNotColleted, _Invoice.TransactionID)
+                        _InventoryDetails.DBFind(True, InventoryDetailList.DBFindEnum.ByTransactionID, _Invoice.TransactionID)
                     End If
 
                 End If
 
 
 
-                _Products.DBFind(True, ProductList.DBFindEnum.LoadForProductIDList, _InventoryDetails.BuildIDList(InventoryDetailList.IDListTypeEnum.ProductID))
+                _Products.DBFind(True, ProductList.DBFindEnum.ProductIDList, _InventoryDetails.BuildIDList(InventoryDetailList.IDListTypeEnum.ProductID))
 
 
                 ' Sorting by OrderCode sets the order of the product lines on each invoice.

@@ -79,11 +79,11 @@ Public Class rptINVCustomerResDetails
             ' OnlyTransactionID is tried. iNumLast holds the detail count after the previous
             ' invoice, so each invoice is judged only on what it added.
             For Each invoice In _Invoices
-                _CustomerEntities.DBFind(False, CustomerEntityList.DBFindEnum.Transaction, invoice.TransactionID)
-                _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.TransactionID, invoice.TransactionID)
+                _CustomerEntities.DBFind(False, CustomerEntityList.DBFindEnum.ByTransactionID, invoice.TransactionID)
+                _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.ByTransactionID, invoice.TransactionID)
 
                 If _InvoiceDetails.Count = iNumLast Then
-                    _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.OnlyTransactionID, invoice.TransactionID)
+                    _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.ByTransactionID, invoice.TransactionID)
                 End If
 
                 iNumLast = _InvoiceDetails.Count
@@ -92,7 +92,7 @@ Public Class rptINVCustomerResDetails
             ' A resident can appear as several CustomerEntity rows across invoices. Only the first
             ' row per SSNString is copied into _Residents, so each person prints once.
             For Each resident In _CustomerEntities
-                If _Residents.Find(CustomerEntityList.FindEnum.SSNString, resident.SSNString) Is Nothing Then _CustomerEntities.CopyInto(_Residents.BaseDataset, "CustomerEntityID = " & resident.CustomerEntityID, DataViewRowState.CurrentRows)
+                If _Residents.Find(CustomerEntityList.FindEnum.BySSNString, resident.SSNString) Is Nothing Then _CustomerEntities.CopyInto(_Residents.BaseDataset, "CustomerEntityID = " & resident.CustomerEntityID, DataViewRowState.CurrentRows)
             Next
 
             ' Residents print in last name, then first name order.

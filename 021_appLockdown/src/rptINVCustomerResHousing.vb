@@ -97,13 +97,13 @@ Public Class rptINVCustomerResHousing
             '   loop through the invoice list and get the invoice details related
             '       to the invoices
             For Each oTransaction In _Invoices
-                _CustomerEntities.DBFind(False, CustomerEntityList.DBFindEnum.FindByInventoryOrderID, oTransaction.TransactionID)
-                _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.FindByInventoryOrderIDAndCustomerEntity, oTransaction.TransactionID)
+                _CustomerEntities.DBFind(False, CustomerEntityList.DBFindEnum.ByTransactionID, oTransaction.TransactionID)
+                _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.ResidentSaleDetailsByTransactionID, oTransaction.TransactionID)
                 ' idx holds the detail count after the previous order. An unchanged count means
                 ' the lookup by order and customer entity added no rows for this order, so the
                 ' details are loaded by order ID alone.
                 If _InvoiceDetails.Count = idx Then
-                    _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.FindByInventoryOrderID, oTransaction.TransactionID)
+                    _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.ByTransactionID, oTransaction.TransactionID)
                 End If
                 idx = _InvoiceDetails.Count()
             Next
@@ -113,7 +113,7 @@ Public Class rptINVCustomerResHousing
             For Each oCustomer In _CustomerEntities
                 '   if we haven't already added this resident to the list,
                 '       add them!
-                If _Residents.Find(CustomerEntityList.FindEnum.FindBySSN, oCustomer.SSNString) Is Nothing Then
+                If _Residents.Find(CustomerEntityList.FindEnum.BySSNString, oCustomer.SSNString) Is Nothing Then
                     _CustomerEntities.CopyInto(_Residents.BaseDataset, "CustomerEntityID = " & oCustomer.CustomerEntityID)
                 End If
             Next

@@ -64,13 +64,13 @@ Public Class rptINVCustomerResHousingSubtotals
 
             For Each iTransaction In _Invoices
                 'Access Transactions and their corresponding Resident first
-                _CustomerEntities.DBFind(False, CustomerEntityList.DBFindEnum.TransactionID, iTransaction.TransactionID)
-                _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.TransactionID, iTransaction.TransactionID)
+                _CustomerEntities.DBFind(False, CustomerEntityList.DBFindEnum.ByTransactionID, iTransaction.TransactionID)
+                _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.ByTransactionID, iTransaction.TransactionID)
                 ' n holds the detail count from before this transaction. If the lookup by
                 ' TransactionID added no rows, the details are looked up by SkuTransactionID
                 ' instead.
                 If _InvoiceDetails.Count = n Then
-                    _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.SkuTransactionID, iTransaction.TransactionID)
+                    _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.ByTransactionID, iTransaction.TransactionID)
                 End If
                 n = _InvoiceDetails.Count
             Next
@@ -79,7 +79,7 @@ Public Class rptINVCustomerResHousingSubtotals
             For Each resident In _CustomerEntities
                 ' One resident can have several CustomerEntity records. Only the first record per
                 ' SSN goes into _Residents.
-                If _Residents.Find(CustomerEntityList.FindEnum.SSN, resident.SSNString) Is Nothing Then
+                If _Residents.Find(CustomerEntityList.FindEnum.BySSNString, resident.SSNString) Is Nothing Then
                     _CustomerEntities.CopyInto(_Residents.BaseDataset(), "CustomerEntityID = " & resident.CustomerEntityID, DataViewRowState.CurrentRows)
                 End If
             Next

@@ -103,19 +103,19 @@ Public Class rptINVCustomerResPickLists
                 'Get linked resident
                 _CustomerEntities.DBFind(False, CustomerEntityList.DBFindEnum.ByTransactionID, trx.TransactionID)
                 'Get details
-                _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.ByBillToCustomerTransactionID, trx.TransactionID)
+                _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.ResidentSaleDetailsByTransactionID, trx.TransactionID)
                 ' No rows were added by the bill-to lookup, so this invoice's details are looked
                 ' up by the ship-to column.
                 If _InvoiceDetails.Count = prevdetailcount Then
                     'Customer ID is stored on ship to Customer column
-                    _InvoiceDetails.DBFind(False, libLockdown.InventoryDetailList.DBFindEnum.ByShipToCustomerTransactionID, trx.TransactionID)
+                    _InvoiceDetails.DBFind(False, libLockdown.InventoryDetailList.DBFindEnum.ByTransactionID, trx.TransactionID)
                 End If
                 prevdetailcount = _InvoiceDetails.Count
             Next
             For Each resident In _CustomerEntities
                 ' A person can have several customer entity rows across invoices; only the first
                 ' row per SSN goes into _Residents, so each resident prints once per pick list.
-                If _Residents.Find(CustomerEntityList.FindEnum.bySSN, resident.SSNString) Is Nothing Then
+                If _Residents.Find(CustomerEntityList.FindEnum.BySSNString, resident.SSNString) Is Nothing Then
                     _CustomerEntities.CopyInto(_Residents.BaseDataset, "CustomerEntityID = " & resident.CustomerEntityID, DataViewRowState.CurrentRows)
                 End If
             Next
@@ -181,7 +181,7 @@ Public Class rptINVCustomerResPickLists
         If _iPageNumber = 0 Then
             Me.PageHeader.Visible = True
         Else
-            Me.PageHeader.Visible = Globals.GlobalSettings.UserOptions.ShowReportHeaderFooter("")
+            Me.PageHeader.Visible = libLockdown.Globals.GlobalSettings.UserOptions.ShowReportHeaderFooter("")
         End If
         ' After the first page the report header is gone, so the title is shown here instead.
         If _iPageNumber > 0 Then Me.lblTitlePerPage.Visible = True

@@ -123,7 +123,7 @@ Public Class rptINVCustomerResPullDetail
     Public Property Inventory() As FinancialEntity
         Set(value As FinancialEntity)
             _Inventory = value
-            _InvProducts.DBFind(True, InventoryProductList.DBFindEnum.InventoryID, _Inventory.EntityID)
+            _InvProducts.DBFind(True, InventoryProductList.DBFindEnum.ByInventoryID, _Inventory.EntityID)
         End Set
         Get
             Return _Inventory
@@ -159,15 +159,15 @@ Public Class rptINVCustomerResPullDetail
             _InvoiceDetails.Clear()
             _CustomerEntities.Clear()
             For Each Invoice As Transaction In _Invoices
-                _CustomerEntities.DBFind(False, CustomerEntityList.DBFindEnum.TransactionID, Invoice.TransactionID)
-                _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.TransactionIDVendorProductID, Invoice.TransactionID)
+                _CustomerEntities.DBFind(False, CustomerEntityList.DBFindEnum.ByTransactionID, Invoice.TransactionID)
+                _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.ByTransactionID, Invoice.TransactionID)
 
                 ' DBFind(False) adds rows to the list, so the count is compared with the count
                 ' after the previous invoice. The TransactionID lookup runs only when the first
                 ' lookup added no rows for this invoice.
                 If _InvoiceDetails.Count = lOldCount Then
 
-                    _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.TransactionID, Invoice.TransactionID)
+                    _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.ByTransactionID, Invoice.TransactionID)
 
                 End If
 
@@ -177,7 +177,7 @@ Public Class rptINVCustomerResPullDetail
             ' Keeps one resident row per SSN, even when that resident has a customer entity row on
             ' several invoices.
             For Each objD As CustomerEntity In _CustomerEntities
-                If _Residents.Find(CustomerEntityList.FindEnum.SSN, objD.SSNString) Is Nothing Then
+                If _Residents.Find(CustomerEntityList.FindEnum.BySSNString, objD.SSNString) Is Nothing Then
 
                     _CustomerEntities.CopyInto(_Residents.BaseDataset, "CustomerEntityID = " & objD.CustomerEntityID, DataViewRowState.CurrentRows)
                 End If
@@ -205,13 +205,13 @@ Public Class rptINVCustomerResPullDetail
             ' TransactionID keeps the invoice ID.
             Dim custdetail As CustomerDetail = _Customer.GetCustomerDetail
             If custdetail IsNot Nothing Then
-                prices.DBFind(ProductPriceList.DBFindEnum.PriceListID, _Customer.GetCustomerDetail.PriceListID)
+                prices.DBFind(ProductPriceList.DBFindEnum.ByPriceListID, _Customer.GetCustomerDetail.PriceListID)
                 Dim pl As InventoryProduct
                 For Each d As InventoryDetail In _InvoiceDetails
-                    pl = _InvProducts.Find(InventoryProductList.FindEnum.ProductID, d.ProductID)
+                    pl = _InvProducts.Find(InventoryProductList.FindEnum.ByProductID, d.ProductID)
 
                     d.VendorProductID = pl.StockLocation
-                    d.TransactionID = prices.Find(ProductPriceList.FindEnum.ProductID, d.ProductID).PickList
+                    d.TransactionID = prices.Find(ProductPriceList.FindEnum.ByProductID, d.ProductID).PickList
 
                 Next
             End If
@@ -298,7 +298,7 @@ Public Class rptINVCustomerResPullDetail
         End If
         ' ResidentSSN is empty until FetchData has supplied a row.
         If _Residents.Count > 0 And Fields("ResidentSSN").Value IsNot Nothing Then
-            Dim tmp As CustomerEntity = _Residents.Find(CustomerEntityList.FindEnum.SSN, Fields("ResidentSSN").Value)
+            Dim tmp As CustomerEntity = _Residents.Find(CustomerEntityList.FindEnum.BySSNString, Fields("ResidentSSN").Value)
         Else
             Cancel()
         End If
@@ -368,7 +368,7 @@ Public Class rptINVCustomerResPullDetail
                     End If
                     ' The first line for a product code is copied into _LocationDetails, and later
                     ' lines add their quantity to that copy.
-                    Dim d As InventoryDetail = _LocationDetails.Find(InventoryDetailList.FindEnum.ProductOrderCode, _InvoiceDetail.ProductOrderCode)
+                    Dim d As InventoryDetail = _LocationDetails.Find(InventoryDetailList.FindEnum.ByOrderCode, _InvoiceDetail.ProductOrderCode)
                     If d Is Nothing Then
                         _InvoiceDetails.CopyInto(_LocationDetails.BaseDataset, "InventoryDetailID = " & _InvoiceDetail.InventoryDetailID, DataViewRowState.CurrentRows)
                     Else
@@ -449,11 +449,11 @@ Public Class rptINVCustomerResPullDetail
                 ' The group key joins the trimmed location parts with single spaces. For example,
                 ' First2 with "A" and "East" gives "A East".
                 Select Case Globals.GlobalSettings.UserOptions.PullSheetLocationFilter("")
-                    Case UserOptions.GUIOptions.PullSheetLocationType.First2
+                    Case libLockdown.UserOptions.GUIOptions.PullSheetLocationType.First2
                         Fields("Location1").Value = _Resident.Location1.Trim & " " & _Resident.Location2.Trim
-                    Case UserOptions.GUIOptions.PullSheetLocationType.First3
+                    Case libLockdown.UserOptions.GUIOptions.PullSheetLocationType.First3
                         Fields("Location1").Value = _Resident.Location1.Trim & " " & _Resident.Location2.Trim & " " & _Resident.Location3.Trim
-                    Case UserOptions.GUIOptions.PullSheetLocationType.First4
+                    Case libLockdown.UserOptions.GUIOptions.PullSheetLocationType.First4
                         Fields("Location1").Value = _Resident.Location1.Trim & " " & _Resident.Location2.Trim & " " & _Resident.Location3.Trim & " " & _Resident.Location4.Trim
                     Case Else
                         Fields("Location1").Value = _Resident.Location1.Trim

@@ -151,7 +151,7 @@ Partial Public Class rptINVCustomerSaleCommission
     Private Sub GetCustomerInfo()
         _CustomerDetail = _Customer.GetCustomerDetail
         Dim PriceLists As New PriceListList()
-        PriceLists.DBFind(PriceListList.DBFindEnum.dbPriceListID, _CustomerDetail.PriceListID)
+        PriceLists.DBFind(PriceListList.DBFindEnum.ByID, _CustomerDetail.PriceListID)
         If PriceLists.Count > 0 Then
             _PriceList = PriceLists(0)
         Else
@@ -160,7 +160,7 @@ Partial Public Class rptINVCustomerSaleCommission
         ' A fresh list per customer keeps the previous customer's prices from carrying over.
         _CustomerProductPrices = Nothing
         _CustomerProductPrices = New ProductPriceList
-        _CustomerProductPrices.DBFind(ProductPriceList.DBFindEnum.dbPriceListCodeActiveProductName, _CustomerDetail.PriceListID)
+        _CustomerProductPrices.DBFind(ProductPriceList.DBFindEnum.ByPriceListID, _CustomerDetail.PriceListID)
     End Sub
 
     ''' <summary>
@@ -190,20 +190,20 @@ Partial Public Class rptINVCustomerSaleCommission
         Dim CollectSalesDetail As New InventoryDetailList
         'get inventory detail for each ticket
         Dim NonCollectTickets As New TransactionList
-        NonCollectTickets.DBFind(TransactionList.DBFindEnum.dbSalesNOTCollectBETWEENDates, _Customer.EntityID, 0, StartDate, EndDate)
+        NonCollectTickets.DBFind(TransactionList.DBFindEnum.CustomerInvoicesPostedByEntityIDNoCollect, _Customer.EntityID, 0, StartDate, EndDate)
         Dim CollectTickets As New TransactionList
-        CollectTickets.DBFind(TransactionList.DBFindEnum.dbSalesCollectBETWEENDates, _Customer.EntityID, 0, StartDate, EndDate)
+        CollectTickets.DBFind(TransactionList.DBFindEnum.CustomerInvoicesPostedByEntityIDOnlyCollect, _Customer.EntityID, 0, StartDate, EndDate)
         Dim iCount = 0
 
         For Each Ticket As Transaction In NonCollectTickets
             ' Voided tickets add nothing to the detail list.
             If Not (Ticket.IsVoided) Then
-                NonCollectSalesDetail.DBFind(False, InventoryDetailList.DBFindEnum.dbInventoryDetailTransactionIDProductIDActiveProduct, Ticket.TransactionID)
+                NonCollectSalesDetail.DBFind(False, InventoryDetailList.DBFindEnum.ResidentSaleDetailsByTransactionID, Ticket.TransactionID)
                 ' The list keeps rows across tickets. If the count still equals the count after
                 ' the previous ticket, the first lookup found nothing for this ticket, and the
                 ' second lookup is tried instead.
                 If NonCollectSalesDetail.Count = iCount Then
-                    NonCollectSalesDetail.DBFind(False, InventoryDetailList.DBFindEnum.dbInventoryDetailTransactionIDActiveProduct, Ticket.TransactionID)
+                    NonCollectSalesDetail.DBFind(False, InventoryDetailList.DBFindEnum.ByTransactionID, Ticket.TransactionID)
                 End If
                 iCount = NonCollectSalesDetail.Count
             End If
@@ -214,9 +214,9 @@ Partial Public Class rptINVCustomerSaleCommission
         iCount = 0
         For Each Ticket As Transaction In CollectTickets
             If Not (Ticket.IsVoided) Then
-                CollectSalesDetail.DBFind(False, InventoryDetailList.DBFindEnum.dbInventoryDetailTransactionIDProductIDActiveProduct, Ticket.TransactionID)
+                CollectSalesDetail.DBFind(False, InventoryDetailList.DBFindEnum.ResidentSaleDetailsByTransactionID, Ticket.TransactionID)
                 If CollectSalesDetail.Count = iCount Then
-                    CollectSalesDetail.DBFind(False, InventoryDetailList.DBFindEnum.dbInventoryDetailTransactionIDActiveProduct, Ticket.TransactionID)
+                    CollectSalesDetail.DBFind(False, InventoryDetailList.DBFindEnum.ByTransactionID, Ticket.TransactionID)
                 End If
                 iCount = CollectSalesDetail.Count
             End If
@@ -259,7 +259,7 @@ Partial Public Class rptINVCustomerSaleCommission
             Dim iBasePrice As Integer
             ' Only these four markup methods derive a base price. Every other method puts the full
             ' product total into the tax buckets.
-            If _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.dbRetailMinusPercent OrElse _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.dbRetailMinusDollars OrElse _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.dbWholesaleMarkupPercent OrElse _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.dbWholesaleMarkupDollars Then
+            If _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.MarkupPercentageAndTax OrElse _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.MarkonPercentageAndTax OrElse _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.CopySitePriceToAllAndTax OrElse _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.SiteMarkonPercentageAndTaxAndResMarkupAndTax Then
                 iBasePrice = _CustomerDetail.GetBasePrice(ProductPrice, iTaxableAmount)
             Else
                 iBasePrice = lActiveProductGroupID
@@ -287,7 +287,7 @@ Partial Public Class rptINVCustomerSaleCommission
             End If
             iExemptAmount = CInt(lQuantity * ProductPrice.ExemptAmount)
             iTaxableAmount = iProductTotal - iTaxExemptAmount
-            If _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.dbRetailMinusPercent OrElse _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.dbRetailMinusDollars OrElse _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.dbWholesaleMarkupPercent OrElse _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.dbWholesaleMarkupDollars Then
+            If _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.MarkupPercentageAndTax OrElse _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.MarkonPercentageAndTax OrElse _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.CopySitePriceToAllAndTax OrElse _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.SiteMarkonPercentageAndTaxAndResMarkupAndTax Then
                 iBasePrice = _CustomerDetail.GetBasePriceWeb(ProductPrice, iTaxableAmount)
             Else
                 iBasePrice = lActiveProductGroupID
@@ -361,7 +361,7 @@ Partial Public Class rptINVCustomerSaleCommission
         Dim iTax4NonCollect As Integer
 
         Select Case _PriceList.MarkupMethod
-            Case PriceList.MarkupMethodEnum.dbTDBPlusPercent
+            Case PriceList.MarkupMethodEnum.CopySitePriceToResidentAndWebAndTax
                 ' This method treats taxable sales as tax-included and takes out the tax as
                 ' taxable × r / (1 + r). For example, with 10800 and r = 0.08: 1/0.08 + 1 = 13.5,
                 ' and 10800 / 13.5 = 800. CInt rounds halves to even.
@@ -369,13 +369,13 @@ Partial Public Class rptINVCustomerSaleCommission
                 _TotalSalesTaxCollect += iCollectSeparatelySalesTax
                 iNonCollectSeparatelySalesTax = CInt(_CustomerTaxableSalesNonCollect / ((1.0# / _PriceList.TaxRatePercentDefault) + 1))
                 _TotalSalesTaxNonCollect += iNonCollectSeparatelySalesTax
-            Case PriceList.MarkupMethodEnum.dbTDBPlusDollars
+            Case PriceList.MarkupMethodEnum.CopySitePriceToResidentAndVendAndTax
                 ' This gives the same figure in another form: 10800 − 10800 / 1.08 = 800.
                 iCollectSeparatelySalesTax = CInt(_CustomerTaxableSalesCollect - (_CustomerTaxableSalesCollect / (1.0# + _PriceList.TaxRatePercentDefault)))
                 _TotalSalesTaxCollect += iCollectSeparatelySalesTax
                 iNonCollectSeparatelySalesTax = CInt(_CustomerTaxableSalesNonCollect - (_CustomerTaxableSalesNonCollect / (1.0# + _PriceList.TaxRatePercentDefault)))
                 _TotalSalesTaxNonCollect += iNonCollectSeparatelySalesTax
-            Case PriceList.MarkupMethodEnum.dbRetailMinusPercent, PriceList.MarkupMethodEnum.dbRetailMinusDollars, PriceList.MarkupMethodEnum.dbWholesaleMarkupPercent, PriceList.MarkupMethodEnum.dbWholesaleMarkupDollars
+            Case PriceList.MarkupMethodEnum.MarkupPercentageAndTax, PriceList.MarkupMethodEnum.MarkonPercentageAndTax, PriceList.MarkupMethodEnum.CopySitePriceToAllAndTax, PriceList.MarkupMethodEnum.SiteMarkonPercentageAndTaxAndResMarkupAndTax
                 ' A zero rate leaves that tax at 0, whatever sits in its bucket.
                 If _CustomerDetail.TaxRate <> 0 Then
                     iNonCollectSeparatelySalesTax = _CustomerTax1NonCollect * _CustomerDetail.TaxRatePercent

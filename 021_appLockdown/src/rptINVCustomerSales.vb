@@ -238,12 +238,12 @@ Partial Public Class rptINVCustomerSales
                     OrderedTotal = 0
                     totalQtyReturned = 0
 
-                    tdtl.DBFind(True, InventoryDetailList.DBFindEnum.ReadReturnTransactionID, Transaction.TransactionID)
+                    tdtl.DBFind(True, InventoryDetailList.DBFindEnum.ByTransactionID, Transaction.TransactionID)
                     tdtl.ActivateFilter(sInvTypeExpr, "", DataViewRowState.CurrentRows)
 
                     For Each Inv As InventoryDetail In tdtl
 
-                        p.DBFind(True, ProductList.DBFindEnum.ReadByProductID, Inv.ProductID)
+                        p.DBFind(True, ProductList.DBFindEnum.ByProductID, Inv.ProductID)
 
                         If p.Count > 0 Then
                             prod = p(0)
@@ -252,7 +252,7 @@ Partial Public Class rptINVCustomerSales
                         If Not prod Is Nothing Then
 
                             Dim ipdl As New InventoryProductList
-                            ipdl.DBFind(True, InventoryProductList.DBFindEnum.ReadByProductID, prod.ProductID)
+                            ipdl.DBFind(True, InventoryProductList.DBFindEnum.ByProductID, prod.ProductID)
 
                             ' LastCost comes from the product record for this transaction's
                             ' inventory.
@@ -278,9 +278,9 @@ Partial Public Class rptINVCustomerSales
                                     Dim kpl As New KitProductsList
                                     Dim pl As New ProductList
 
-                                    pl.DBFind(True, ProductList.DBFindEnum.ReadAll, 0)
+                                    pl.DBFind(True, ProductList.DBFindEnum.All, 0)
 
-                                    kpl.DBFind(KitProductsList.DBFindEnum.ReadKit, prod.ProductID)
+                                    kpl.DBFind(KitProductsList.DBFindEnum.ByKitID, prod.ProductID)
 
                                     For Each kitProducts As KitProducts In kpl
 

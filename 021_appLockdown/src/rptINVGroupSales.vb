@@ -56,7 +56,7 @@ Public Class rptINVGroupSales
 
         Dim oPriceList As New PriceListList
 
-        oPriceList.DBFind(True, PriceListList.DBFindEnum.GetByInvoiceDetailIDList, InvoiceDetails.BuildUniqueIDList(InvoiceDetailList.BuildListTypeEnum.All), True)
+        oPriceList.DBFind(True, PriceListList.DBFindEnum.ByIDList, InvoiceDetails.BuildUniqueIDList(InvoiceDetailList.BuildListTypeEnum.PriceListID), True)
         For Each oInv As PriceList In oPriceList
             ' OrElse keeps the flag set once any price list is taxable.
             _ShowTax = _ShowTax OrElse oInv.IsTaxable

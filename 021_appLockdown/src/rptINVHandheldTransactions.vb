@@ -49,9 +49,9 @@ Partial Public Class rptINVHandheldTransactions
                 _LastHandheldCode = _Transaction.HandheldCode
             End If
             ' Users and facility entities are loaded once for the lookups in the detail rows.
-            _Users.DBFind(UserList.DBFindEnum.All, 0)
+            _Users.DBFind(UserList.DBFindEnum.AllUsers, 0)
 
-            _Entities.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Facility)
+            _Entities.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident)
         End Set
     End Property
 

@@ -23,8 +23,8 @@ Public Class rptINVInventoryAdjust
             _Adjustment = value
             ' Product descriptions are looked up only among active products. The details below are
             ' limited to this transaction's ID.
-            _Products.DBFind(True, ProductList.DBFindEnum.IsActive, 0)
-            _InvDetails.DBFind(True, InventoryDetailList.DBFindEnum.TransactionID, _Adjustment.TransactionID)
+            _Products.DBFind(True, ProductList.DBFindEnum.AllActiveProducts, 0)
+            _InvDetails.DBFind(True, InventoryDetailList.DBFindEnum.ByTransactionID, _Adjustment.TransactionID)
             ' Sorting by order code sets the row order of the detail band.
             _InvDetails.ActivateFilter("", "ProductOrderCode ASC", DataViewRowState.CurrentRows)
             ' One run of the report consumes this enumerator. Set Adjustment again before running
@@ -638,7 +638,7 @@ Public Class rptINVInventoryAdjust
 
     Private Sub Detail_Format(sender As Object, e As EventArgs) Handles Detail.Format
         If _InvDetail IsNot Nothing Then
-            Dim oProduct As libLockdown.Product = _Products.Find(ProductList.FindEnum.ProductID, _InvDetail.ProductID)
+            Dim oProduct As libLockdown.Product = _Products.Find(ProductList.FindEnum.ByProductID, _InvDetail.ProductID)
             lblCode.Text = _InvDetail.ProductOrderCode
             lblProduct.Text = oProduct.ShortDescription
             lblQty.Text = _InvDetail.UnitsReceived

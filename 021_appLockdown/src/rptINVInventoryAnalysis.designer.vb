@@ -33,8 +33,8 @@ Partial Public Class rptINVInventoryAnalysis
         Set(ByVal Value As ProductList)
             _Products = Value
             _ProductEnumerator = _Products.GetEnumerator
-            _ProductGroups.DBFind(ProductGroupList.DBFindEnum.PopulateAll, Nothing)
-            _VenProducts.DBFind(VendorProductList.DBFindEnum.CPIDs, _Products.MakeListString)
+            _ProductGroups.DBFind(ProductGroupList.DBFindEnum.All, Nothing)
+            _VenProducts.DBFind(VendorProductList.DBFindEnum.ByProductIDInList, _Products.MakeListString)
         End Set
     End Property
     Public Property InventoryLocations As FinancialEntityList

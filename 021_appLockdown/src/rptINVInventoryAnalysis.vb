@@ -76,7 +76,7 @@ Partial Public Class rptINVInventoryAnalysis
         ' At header time _Product is the first product of the new group. The group found here is
         ' also what the footer prints.
         If Not IsNothing(_Product) Then
-            _ProductGroup = _ProductGroups.Find(ProductGroupList.FindEnum.ProductGroupID, _Product.GroupID)
+            _ProductGroup = _ProductGroups.Find(ProductGroupList.FindEnum.ByGroupID, _Product.GroupID)
             lblCategory.Text = _ProductGroup.Name.ToUpper
         End If
 
@@ -117,28 +117,28 @@ Partial Public Class rptINVInventoryAnalysis
             ' Received, AdjustedR, vendor-return and AdjustedReceived rows are all summed into one
             ' received quantity.
             If Not InventoryProductsReceived Is Nothing AndAlso InventoryProductsReceived.Count > 0 Then
-                iReceivedQty += InventoryProductsReceived.Sum(InventoryDetailList.SumEnum.Quantity)
+                iReceivedQty += InventoryProductsReceived.Sum(InventoryDetailList.SumEnum.QtyReceived)
             End If
             If Not InventoryProductsAdjustedR Is Nothing AndAlso InventoryProductsAdjustedR.Count > 0 Then
-                iReceivedQty += InventoryProductsAdjustedR.Sum(InventoryDetailList.SumEnum.Quantity)
+                iReceivedQty += InventoryProductsAdjustedR.Sum(InventoryDetailList.SumEnum.QtyReceived)
             End If
 
             If Not InventoryProductsVendorReturns Is Nothing AndAlso InventoryProductsVendorReturns.Count > 0 Then
-                iReceivedQty += InventoryProductsVendorReturns.Sum(InventoryDetailList.SumEnum.Quantity)
+                iReceivedQty += InventoryProductsVendorReturns.Sum(InventoryDetailList.SumEnum.QtyReceived)
             End If
 
             If Not InventoryProductsAdjustedReceived Is Nothing AndAlso InventoryProductsAdjustedReceived.Count > 0 Then
-                iReceivedQty += InventoryProductsAdjustedReceived.Sum(InventoryDetailList.SumEnum.Quantity)
+                iReceivedQty += InventoryProductsAdjustedReceived.Sum(InventoryDetailList.SumEnum.QtyReceived)
             End If
             If Not InventoryProductsAdjustedC Is Nothing AndAlso InventoryProductsAdjustedC.Count > 0 Then
-                iAdjustQty = InventoryProductsAdjustedC.Sum(InventoryDetailList.SumEnum.Quantity)
+                iAdjustQty = InventoryProductsAdjustedC.Sum(InventoryDetailList.SumEnum.QtyReceived)
             End If
             If Not InventoryProductSales Is Nothing AndAlso InventoryProductSales.Count > 0 Then
                 ' Sales are summed from the Amount field, while the other lists use Quantity.
-                iSales = InventoryProductSales.Sum(InventoryDetailList.SumEnum.Amount)
+                iSales = InventoryProductSales.Sum(InventoryDetailList.SumEnum.ReceiptTotalAmount)
             End If
             If Not InventoryProductsVariance Is Nothing AndAlso InventoryProductsVariance.Count > 0 Then
-                iVariance = InventoryProductsVariance.Sum(InventoryDetailList.SumEnum.Quantity)
+                iVariance = InventoryProductsVariance.Sum(InventoryDetailList.SumEnum.QtyReceived)
             End If
 
             iEndingQty = _Product.GetQtyOnHand(Nothing, InventoryLocations, EndDate, False)
@@ -147,7 +147,7 @@ Partial Public Class rptINVInventoryAnalysis
             ' With no last cost, vendor price is divided by pieces per unit. For example, 24.00 /
             ' 12 gives 2.00. The SalePiecesPerUnit > 0 check avoids dividing by zero.
             If dLastCost = 0 Then
-                Dim VenProd As VendorProduct = _VenProducts.Find(VendorProductList.FindByTwoEnum.VendorAndProductID, _InventoryProduct.Vendor1ID, _Product.ProductID, False)
+                Dim VenProd As VendorProduct = _VenProducts.Find(VendorProductList.FindByTwoEnum.ByVendorIDProductID, _InventoryProduct.Vendor1ID, _Product.ProductID, False)
                 If Not IsNothing(VenProd) AndAlso VenProd.SalePiecesPerUnit > 0 Then
                     dLastCost = (VenProd.VendorPrice / VenProd.SalePiecesPerUnit)
                 Else
@@ -218,7 +218,7 @@ Partial Public Class rptINVInventoryAnalysis
             InventoryProductsVariance.ActivateFilter("ProductID= " & _Product.ProductID, "", DataViewRowState.CurrentRows)
             InventoryProductsVendorReturns.ActivateFilter("ProductID= " & _Product.ProductID, "", DataViewRowState.CurrentRows)
             InventoryProductsAdjustedReceived.ActivateFilter("ProductID= " & _Product.ProductID, "", DataViewRowState.CurrentRows)
-            _InventoryProduct = InventoryProducts.Find(InventoryProductList.FindEnum.ProductID, _Product.ProductID)
+            _InventoryProduct = InventoryProducts.Find(InventoryProductList.FindEnum.ByProductID, _Product.ProductID)
         Else
             ' Clearing _Product makes the header and detail skip product work once the data ends.
             eArgs.EOF = True

@@ -35,14 +35,14 @@ Public Class rptINVInventoryAnalysisTotals
             ' Assigning Products reloads all product groups and restarts the group enumerator. Set
             ' it once per run, before the report starts, because FetchData calls MoveNext on that
             ' enumerator.
-            Me._ProductGroups.DBFind(ProductGroupList.DBFindEnum.None, Nothing)
+            Me._ProductGroups.DBFind(ProductGroupList.DBFindEnum.All, Nothing)
             Me._ProductGroups.ActivateFilter("", "PrintPriority ASC", DataViewRowState.CurrentRows)
             ' The enumerator is bound to the list held now, so replacing ProductGroups after this
             ' does not change which groups print.
             _ProductGroupEnumerator = Me._ProductGroups.GetEnumerator
             ' Vendor prices are loaded only for products in this list. Detail_Format uses them as
             ' the fallback cost.
-            _VenProducts.DBFind(VendorProductList.DBFindEnum.ByProductList, _Products.MakeListString)
+            _VenProducts.DBFind(VendorProductList.DBFindEnum.ByProductIDInList, _Products.MakeListString)
         End Set
     End Property
     Public Property ProductGroups As New ProductGroupList
@@ -789,7 +789,7 @@ Public Class rptINVInventoryAnalysisTotals
             Me.InventoryProductsAdjustedReceived.ActivateFilter("ProductID= " & prod.ProductID, "PurchaseName ASC", DataViewRowState.CurrentRows)
             ' This writes the public InventoryProduct property, which ends up holding the last
             ' product seen.
-            _InventoryProduct = Me.InventoryProducts.Find(InventoryProductList.FindEnum.ByID, prod.ProductID)
+            _InventoryProduct = Me.InventoryProducts.Find(InventoryProductList.FindEnum.ByProductID, prod.ProductID)
             ' All three counters restart per product because each assignment below depends on a
             ' non-empty list.
             iReceived = 0
@@ -798,23 +798,23 @@ Public Class rptINVInventoryAnalysisTotals
             ' The Receive column adds four kinds of movement: receipts, R adjustments, vendor
             ' returns and adjusted receipts. Only C adjustments feed the Adjust column.
             If Me.InventoryProductsReceived IsNot Nothing Then
-                If Me.InventoryProductsReceived.Count > 0 Then iReceived += Me.InventoryProductsReceived.Sum(InventoryDetailList.SumEnum.Count)
+                If Me.InventoryProductsReceived.Count > 0 Then iReceived += Me.InventoryProductsReceived.Sum(InventoryDetailList.SumEnum.QtyReceived)
             End If
             If Me.InventoryProductsAdjustedR IsNot Nothing Then
-                If Me.InventoryProductsAdjustedR.Count > 0 Then iReceived += Me.InventoryProductsAdjustedR.Sum(InventoryDetailList.SumEnum.Count)
+                If Me.InventoryProductsAdjustedR.Count > 0 Then iReceived += Me.InventoryProductsAdjustedR.Sum(InventoryDetailList.SumEnum.QtyReceived)
             End If
             If Me.InventoryProductsVendorReturns IsNot Nothing Then
-                If Me.InventoryProductsVendorReturns.Count > 0 Then iReceived += Me.InventoryProductsVendorReturns.Sum(InventoryDetailList.SumEnum.Count)
+                If Me.InventoryProductsVendorReturns.Count > 0 Then iReceived += Me.InventoryProductsVendorReturns.Sum(InventoryDetailList.SumEnum.QtyReceived)
             End If
             If Me.InventoryProductsAdjustedReceived IsNot Nothing Then
-                If Me.InventoryProductsAdjustedReceived.Count > 0 Then iReceived += Me.InventoryProductsAdjustedReceived.Sum(InventoryDetailList.SumEnum.Count)
+                If Me.InventoryProductsAdjustedReceived.Count > 0 Then iReceived += Me.InventoryProductsAdjustedReceived.Sum(InventoryDetailList.SumEnum.QtyReceived)
             End If
             If Me.InventoryProductsAdjustedC IsNot Nothing Then
-                If Me.InventoryProductsAdjustedC.Count > 0 Then iAdj = Me.InventoryProductsAdjustedC.Sum(InventoryDetailList.SumEnum.Count)
+                If Me.InventoryProductsAdjustedC.Count > 0 Then iAdj = Me.InventoryProductsAdjustedC.Sum(InventoryDetailList.SumEnum.QtyReceived)
             End If
             If Me.InventoryProductSales IsNot Nothing Then
                 ' Sales uses the Sold sum, while the other columns use Count.
-                If Me.InventoryProductSales.Count > 0 Then iSold = Me.InventoryProductSales.Sum(InventoryDetailList.SumEnum.Sold)
+                If Me.InventoryProductSales.Count > 0 Then iSold = Me.InventoryProductSales.Sum(InventoryDetailList.SumEnum.QtyOrdered)
             End If
             ' On-hand quantity is taken at EndDate across InventoryLocations.
             iOH = prod.GetQtyOnHand(Nothing, Me.InventoryLocations, Me.EndDate, False)
@@ -823,7 +823,7 @@ Public Class rptINVInventoryAnalysisTotals
             ' is 0 when Vendor1 has no vendor product or its piece count is not positive, and a 0
             ' price adds nothing to any column.
             If iPrice = 0 Then
-                Dim venProd As VendorProduct = _VenProducts.Find(VendorProductList.FindByTwoEnum.ByProdv, _InventoryProduct.Vendor1ID, prod.ProductID, False)
+                Dim venProd As VendorProduct = _VenProducts.Find(VendorProductList.FindByTwoEnum.ByVendorIDProductID, _InventoryProduct.Vendor1ID, prod.ProductID, False)
                 If IsNothing(venProd) = False AndAlso venProd.SalePiecesPerUnit > 0 Then
                     ' The quotient is rounded to a whole number when stored in Int64, e.g. 1000 /
                     ' 3 = 333.33 stores 333.

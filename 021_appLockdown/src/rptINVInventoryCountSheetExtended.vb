@@ -17,7 +17,7 @@ Public Class rptINVInventoryCountSheetExtended
          ' Products must be assigned before the report runs, because FetchData reads this
          ' enumerator. Vendor products are loaded once here and filtered per product later.
          _ProductEnumerator = _Products.GetEnumerator
-         _VendorProducts.DBFind(VendorProductList.DBFindEnum.dbLoadLockdown, 0)
+         _VendorProducts.DBFind(VendorProductList.DBFindEnum.All, 0)
       End Set
    End Property
 

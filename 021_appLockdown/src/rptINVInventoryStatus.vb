@@ -24,7 +24,7 @@ Partial Public Class rptINVInventoryStatus
       _InventoryProducts.Clear()
 
       For Each oEntity As FinancialEntity In oEntities
-        _InventoryProducts.DBFind(False, InventoryProductList.DBFindEnum.eDBFEByInventoryID, oEntity.InventoryID)
+        _InventoryProducts.DBFind(False, InventoryProductList.DBFindEnum.ByInventoryID, oEntity.InventoryID)
       Next oEntity
 
     End Set
@@ -74,7 +74,7 @@ Partial Public Class rptINVInventoryStatus
   Private Sub rptTransactions_ReportStart(sender As Object, e As EventArgs) Handles MyBase.ReportStart
     ' Reset so running the report again numbers pages from 1.
     _iPageNumber = 0
-    _Products.DBFind(True, ProductList.DBFindEnum.eDBFEAll, 0)
+    _Products.DBFind(True, ProductList.DBFindEnum.All, 0)
     FormatHeader(ReportHeader)
     FormatPageFooter(PageFooter)
     FormatPageHeader(PageHeader)
@@ -121,7 +121,7 @@ Partial Public Class rptINVInventoryStatus
 
     ' Only products found in the inventories set through Inventories get their code, description
     ' and status filled in.
-    _InvProduct = _InventoryProducts.Find(InventoryProductList.FindEnum.eByProductID, _Product.ProductID)
+    _InvProduct = _InventoryProducts.Find(InventoryProductList.FindEnum.ByProductID, _Product.ProductID)
     If _InvProduct Is Nothing Then Exit Sub
 
     lblCode.Text = _Product.OrderCode

@@ -629,7 +629,7 @@ Public Class rptINVInventoryValue
         For Each fe As FinancialEntity In _InventoryLocations
             _ProductAccounts.DBFindInventoryAccounts(False, 0, fe.EntityID)
         Next fe
-        _InventoryAssetAccts.DBFind(True, AccountList.DBFindEnum.ByTypeID, AccountList.AccountType.InventoryAssets)
+        _InventoryAssetAccts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.ASSET_INVENTORY)
         ' _AccountChanges is loaded only when an end date is used, and Detail_Format reads it only
         ' in that same case.
         If _UseEndDate Then
@@ -693,13 +693,13 @@ Public Class rptINVInventoryValue
 
             If _UseEndDate Then
                 For Each fe In InventoryLocations
-                    acct = _ProductAccounts.Find(AccountList.AccountType.ProductQtyOnHand, fe, Nothing, _Product.ProductID, 0, False)
+                    acct = _ProductAccounts.Find(AccountList.AccountType.INVENTORY_QTY_ONHAND, fe, Nothing, _Product.ProductID, 0, False)
                     If acct IsNot Nothing Then iAmount = acct.Balance - _AccountChanges.GetBalanceChangeByID(acct.AccountID, acct.IsDebitBalance)
                 Next
                 dMaxUnitCost = 0.0
                 lTotalValue = 0
                 For Each fe In _InventoryLocations
-                    acct = _InventoryAssetAccts.Find(AccountList.AccountType.InventoryAssets, fe, Nothing, _Product.ProductID, 0, False)
+                    acct = _InventoryAssetAccts.Find(AccountList.AccountType.ASSET_INVENTORY, fe, Nothing, _Product.ProductID, 0, False)
                     If acct Is Nothing Then
                         lTotalValue = 0
                     Else

@@ -30,7 +30,7 @@ Public Class rptINVInventoryValueLastCost
             ' before any rerun. The inventory asset accounts loaded next are used only when
             ' UseEndDate is on.
             _ProductEnumerator = _Products.GetEnumerator()
-            _InventoryAssetAccts.DBFind(True, AccountList.DBFindEnum.ByAccountType, AccountList.AccountType.InventoryAsset)
+            _InventoryAssetAccts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.ASSET_INVENTORY)
         End Set
     End Property
 
@@ -737,7 +737,7 @@ Public Class rptINVInventoryValueLastCost
             ' lastCostProductSpecifics is looked up only when LastCostInventory is set. If that
             ' inventory has no entry for the product, the report stops with an error.
             If Not _LastCostInventory Is Nothing Then
-                lastCostProductSpecifics = CType(GlobalSettings.InventoryProducts(_LastCostInventory.EntityID), InventoryProductList).Find(InventoryProductList.FindEnum.InventoryProductByProductID, _Product.ProductID)
+                lastCostProductSpecifics = CType(GlobalSettings.InventoryProducts(_LastCostInventory.EntityID), InventoryProductList).Find(InventoryProductList.FindEnum.ByProductID, _Product.ProductID)
                 If lastCostProductSpecifics Is Nothing Then
                     Throw New Exception("Could not find inventory specific data for the product " & _Product.OrderCode & " " & _Product.ShortDescription)
                 End If
@@ -750,7 +750,7 @@ Public Class rptINVInventoryValueLastCost
 
                 For Each location In InventoryLocations
 
-                    acct = _ProductAccounts.Find(AccountList.AccountType.BothPayFromAndDepositToAccount, location, Nothing, _Product.ProductID, 0, False)
+                    acct = _ProductAccounts.Find(AccountList.AccountType.INVENTORY_QTY_ONHAND, location, Nothing, _Product.ProductID, 0, False)
                     If Not acct Is Nothing Then
                         QtyOnHand = QtyOnHand + (acct.Balance - _AccountChanges.GetBalanceChangeByID(acct.AccountID, acct.IsDebitBalance))
                     End If

@@ -37,8 +37,8 @@ Public Class rptINVInvoiceCreditReasons
             _CustomerEntities.Clear()
             _CreditReasonOccurences.Clear()
             For Each Invoice In _Invoices
-                _CustomerEntities.DBFind(False, CustomerEntityList.DBFindEnum.FindByTransactionID, Invoice.TransactionID)
-                _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.ByCreditReasonTransactionID, Invoice.TransactionID)
+                _CustomerEntities.DBFind(False, CustomerEntityList.DBFindEnum.ByTransactionID, Invoice.TransactionID)
+                _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.ResidentSaleDetailsByTransactionID, Invoice.TransactionID)
                 ' Compares against the count after the previous invoice, so only rows found for
                 ' this invoice count. When none were found by credit reason, the invoice is looked
                 ' up by transaction ID instead.
@@ -52,7 +52,7 @@ Public Class rptINVInvoiceCreditReasons
             For Each Resident In _CustomerEntities
                 ' Only the first entity per SSN goes into _Residents, so a resident with several
                 ' entity records prints as one row.
-                If _Residents.Find(CustomerEntityList.FindEnum.BySSN, Resident.SSNString) Is Nothing Then
+                If _Residents.Find(CustomerEntityList.FindEnum.BySSNString, Resident.SSNString) Is Nothing Then
                     _CustomerEntities.CopyInto(_Residents.BaseDataset, "CustomerEntityID = " & Resident.CustomerEntityID, DataViewRowState.CurrentRows)
                 End If
             Next
@@ -167,13 +167,13 @@ Public Class rptINVInvoiceCreditReasons
             Dim InventoryDetail As InventoryDetail
             Dim sCreditList As New CreditReasonList
 
-            sCreditList.DBFind(True, libLockdown.CreditReasonList.DBFindEnum.ByCreditReasonID, 0)
+            sCreditList.DBFind(True, libLockdown.CreditReasonList.DBFindEnum.AllCurrent, 0)
             Dim CreditReason As CreditReason
             Dim sNoReason As String = "No Reason Set"
             Dim sShortCreditReason As String = ""
             Dim sCreditDollar As String = ""
             For Each InventoryDetail In _InvoiceDetails
-                CreditReason = sCreditList.Find(CreditReasonList.FindEnum.ByCreditReasonType, InventoryDetail.CreditReason)
+                CreditReason = sCreditList.Find(CreditReasonList.FindEnum.ByCreditReasonID, InventoryDetail.CreditReason)
 
                 sShortCreditReason = If(sShortCreditReason, "")
                 Dim sCreditReason As String = ""

@@ -84,13 +84,13 @@ Public Class rptINVInvoiceResidents
             _InvoiceDetails.Clear()
             _CustomerEntities.Clear()
             For Each oInvoice As Transaction In _Invoices
-                _CustomerEntities.DBFind(False, CustomerEntityList.DBFindEnum.FindByTransactionID, oInvoice.TransactionID)
-                _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.FindByTransactionID, oInvoice.TransactionID)
+                _CustomerEntities.DBFind(False, CustomerEntityList.DBFindEnum.ByTransactionID, oInvoice.TransactionID)
+                _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.ByTransactionID, oInvoice.TransactionID)
                 ' The detail list grows across invoices, so a count equal to iLast means the
                 ' by-transaction lookup added no rows for this invoice; only then is the composite
                 ' lookup tried.
                 If _InvoiceDetails.Count = iLast Then
-                    _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.FindByTransactionIDComposite, oInvoice.TransactionID)
+                    _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.ByTransactionID, oInvoice.TransactionID)
                 End If
                 iLast = _InvoiceDetails.Count
             Next
@@ -99,7 +99,7 @@ Public Class rptINVInvoiceResidents
             ' transaction; only the first record for each SSNString is copied, so each resident
             ' prints once.
             For Each oCustomerEntity As CustomerEntity In _CustomerEntities
-                If _Residents.Find(CustomerEntityList.FindEnum.FindBySSN, oCustomerEntity.SSNString) Is Nothing Then
+                If _Residents.Find(CustomerEntityList.FindEnum.BySSNString, oCustomerEntity.SSNString) Is Nothing Then
                     _CustomerEntities.CopyInto(_Residents.BaseDataset, "CustomerEntityID = " & oCustomerEntity.CustomerEntityID)
                 End If
             Next

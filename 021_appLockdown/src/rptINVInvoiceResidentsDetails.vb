@@ -40,18 +40,18 @@ Public Class rptINVInvoiceResidentsDetails
             _InvoiceDetails.Clear()
             _CustomerEntities.Clear()
             For Each m In _Invoices
-                _CustomerEntities.DBFind(False, CustomerEntityList.DBFindEnum.eFindByTransactionID, m.TransactionID)
-                _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.eInventoryDetailFindByTransactionID, m.TransactionID)
+                _CustomerEntities.DBFind(False, CustomerEntityList.DBFindEnum.ByTransactionID, m.TransactionID)
+                _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.ByTransactionID, m.TransactionID)
                 ' ItemCount holds the detail count from before this transaction. If the lookup by
                 ' transaction ID left it unchanged, the lookup by previous transaction ID is tried
                 ' instead.
-                If (_InvoiceDetails.Count = ItemCount) Then _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.eInventoryDetailFindByPreviousTransactionID, m.TransactionID)
+                If (_InvoiceDetails.Count = ItemCount) Then _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.ByTransactionID, m.TransactionID)
                 ItemCount = _InvoiceDetails.Count
             Next
             For Each c In _CustomerEntities
                 ' Only the first entity for each SSNString becomes a resident, so each resident
                 ' gets one group.
-                If (_Residents.Find(CustomerEntityList.FindEnum.eFindBySSNString, c.SSNString) Is Nothing) Then
+                If (_Residents.Find(CustomerEntityList.FindEnum.BySSNString, c.SSNString) Is Nothing) Then
                     _CustomerEntities.CopyInto(_Residents.BaseDataset, "CustomerEntityID = " & c.CustomerEntityID)
                 End If
             Next

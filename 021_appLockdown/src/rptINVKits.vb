@@ -30,8 +30,8 @@ Private Sub rptTransactions_ReportStart(ByVal sender As System.Object, ByVal e A
     FormatPageFooter(PageFooter)
     FormatPageHeader(PageHeader)
 
-    _KitProducts.DBFind(libLockdown.KitProductsList.DBFindEnum.eAll, 0)
-    _AllProducts.DBFind(True, libLockdown.ProductList.DBFindEnum.eAll, 0)
+    _KitProducts.DBFind(libLockdown.KitProductsList.DBFindEnum.All, 0)
+    _AllProducts.DBFind(True, libLockdown.ProductList.DBFindEnum.All, 0)
 End Sub
 
 Private Sub PageHeader_Format(sender As Object, e As EventArgs) Handles PageHeader.Format
@@ -130,7 +130,7 @@ Private Sub rptTransactions_FetchData(ByVal sender As System.Object, ByVal eArgs
         If (_ProductEnumerator.MoveNext) Then
             _Product = _ProductEnumerator.Current
 
-            _KitProducts.DBFind(libLockdown.KitProductsList.DBFindEnum.eMasterProductID, _Product.ProductID)
+            _KitProducts.DBFind(libLockdown.KitProductsList.DBFindEnum.ByKitID, _Product.ProductID)
             _KitProductsEnumerator = _KitProducts.GetEnumerator
 
             eArgs.EOF = False

@@ -43,7 +43,7 @@ Public Class rptINVMasterInvoice
 			For Each _Customer In _Customers
 				_Invoices.DBFindInvoices(False, dtStart, dtEnd, CInt(_Customer.EntityID), IndigentView, CollectView, ViewCredits, VendingView)
 			Next
-			InventoryCustomers.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.dbFindEntityGroupAndDebitCardSetting, libLockdown.FinancialEntity.EntityGroupEnum.egInventory, True)
+			InventoryCustomers.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityGroup, libLockdown.FinancialEntity.EntityGroupEnum.Inventory, True)
 			CustomerTransactions.CopyInto(_Invoices.BaseDataset, "InventoryID IN " & InventoryCustomers.BuildEntityIDListString, DataViewRowState.CurrentRows)
 			_Invoices.LoadDetailList()
 
@@ -94,12 +94,12 @@ Public Class rptINVMasterInvoice
 		_iPageNumber = 0
 
 		lblPeriod.Text = SubTitle
-		_CustomerContacts.DBFind(libLockdown.ContactList.DBFindEnum.dbFindPrimary, 0)
+		_CustomerContacts.DBFind(libLockdown.ContactList.DBFindEnum.ByEntityID, 0)
 		' Order matters: price lists come from the customer details, and product prices from those
 		' price lists.
-		_CustomerDetails.DBFind(libLockdown.CustomerDetailList.DBFindEnum.dbFindByEntityIDList, _Customers.BuildEntityIDListString)
-		_PriceLists.DBFind(libLockdown.PriceListList.DBFindEnum.FindByIDList, _CustomerDetails.BuildList(libLockdown.CustomerDetailList.BuildListEnum.PriceListID))
-		_ProductPrices.DBFind(libLockdown.ProductPriceList.DBFindEnum.FindByPriceListIDs, _PriceLists.BuildList(libLockdown.PriceListList.BuildListEnum.PriceListID))
+		_CustomerDetails.DBFind(libLockdown.CustomerDetailList.DBFindEnum.ByEntityIDList, _Customers.BuildEntityIDListString)
+		_PriceLists.DBFind(libLockdown.PriceListList.DBFindEnum.ByIDList, _CustomerDetails.BuildList(libLockdown.CustomerDetailList.BuildListEnum.PriceListID))
+		_ProductPrices.DBFind(libLockdown.ProductPriceList.DBFindEnum.ByPriceListIDList, _PriceLists.BuildList(libLockdown.PriceListList.BuildListEnum.PriceListID))
 
 	End Sub
 
@@ -112,7 +112,7 @@ Public Class rptINVMasterInvoice
 			' replaced by the shared logo document.
 			picInvoiceLogo.Image = Drawing.Image.FromFile(libLockdown.Globals.GlobalSettings.UserOptions.InvoiceLogoPath(""))
 		ElseIf libLockdown.Globals.GlobalSettings.StationConfig.AllowSharedFolders AndAlso libLockdown.Globals.GlobalSettings.UserOptions.InvoiceLogoPath("") <> "" Then
-			Dim st As System.IO.Stream = libLockdown.SharedDocument.GetDataByNameAndTypeAndPriority(libLockdown.SharedDocument.GenericTemplateFileNames.InvoiceLogoImage, libLockdown.SharedDocument.FileTypes.Image, libLockdown.Globals.GlobalSettings.UserOptions.InvoiceLogoPathPriority)
+			Dim st As System.IO.Stream = libLockdown.SharedDocument.GetDataByNameAndTypeAndPriority(libLockdown.SharedDocument.GenericTemplateFileNames.InvoiceLogoImage, libLockdown.SharedDocument.FileTypes.GenericTemplate, libLockdown.Globals.GlobalSettings.UserOptions.InvoiceLogoPathPriority)
 			If modGeneral.IsValidImage(st) Then
 				picInvoiceLogo.Image = Drawing.Image.FromStream(st)
 			End If
@@ -226,7 +226,7 @@ Public Class rptINVMasterInvoice
 			TotalCount = 0
 
 			CustomerDetails = _CustomerDetails.Find(CInt(_Customer.EntityID))
-			PriceList = _PriceLists.Find(libLockdown.PriceListList.FindEnum.dbFindByID, CustomerDetails.PriceListID)
+			PriceList = _PriceLists.Find(libLockdown.PriceListList.FindEnum.ByID, CustomerDetails.PriceListID)
 
 			_Invoices.ActivateFilter("PrimaryEntityID = " & _Customer.EntityID, "", DataViewRowState.CurrentRows)
 			For Each _Invoice In _Invoices
@@ -235,11 +235,11 @@ Public Class rptINVMasterInvoice
 				' are read by order transaction ID, falling back to transaction key when that
 				' finds nothing.
 				If _Invoice.DatePosted < libLockdown.Globals.GlobalSettings.UserOptions.Version5UpgradeDate Then
-					_InventoryDetails.DBFind(True, libLockdown.InventoryDetailList.DBFindEnum.FindByTransactionKey, _Invoice.TransactionID)
+					_InventoryDetails.DBFind(True, libLockdown.InventoryDetailList.DBFindEnum.ByTransactionID, _Invoice.TransactionID)
 				Else
-					_InventoryDetails.DBFind(True, libLockdown.InventoryDetailList.DBFindEnum.FindOrderDetailsByOrderTransactionID, _Invoice.TransactionID)
+					_InventoryDetails.DBFind(True, libLockdown.InventoryDetailList.DBFindEnum.ByTransactionID, _Invoice.TransactionID)
 					If _InventoryDetails.Count < 1 Then
-						_InventoryDetails.DBFind(True, libLockdown.InventoryDetailList.DBFindEnum.FindByTransactionKey, _Invoice.TransactionID)
+						_InventoryDetails.DBFind(True, libLockdown.InventoryDetailList.DBFindEnum.ByTransactionID, _Invoice.TransactionID)
 					End If
 				End If
 
@@ -260,14 +260,14 @@ Public Class rptINVMasterInvoice
 						' In this branch StateCourtCost collects the line totals and
 						' SecondCourtCost the quantities ordered.
 						For Each InventoryDetail As libLockdown.InventoryDetail In _InventoryDetails
-							If InventoryDetail.Type = libLockdown.InventoryDetail.InventoryDetailType.PhoneDetail Then
+							If InventoryDetail.Type = libLockdown.InventoryDetail.InventoryDetailType.Unspecified Then
 								StateCourtCost += InventoryDetail.ResidentTotalAmount
 								Dim SubTotal As Double = 0
 								Dim TaxTotal As Double = 0
 								Dim Coms As Double = 0
 								Dim Fds As Double = 0
 								Dim CityCts As Double = 0
-								Dim ProductPrice As libLockdown.ProductPrice = _ProductPrices.Find(libLockdown.ProductPriceList.FindEnum.dbFindByProductAndPriceListID, InventoryDetail.ProductID, PriceList.PriceListID)
+								Dim ProductPrice As libLockdown.ProductPrice = _ProductPrices.Find(libLockdown.ProductPriceList.FindEnum.ByProductIDAndPriceList, InventoryDetail.ProductID, PriceList.PriceListID)
 								If _Invoice.Detail.IsCollect Then
 									' Collect invoices use the web tax flags and web base price;
 									' all others use the plain ones.

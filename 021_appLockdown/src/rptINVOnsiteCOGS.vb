@@ -71,9 +71,9 @@ Public Class rptINVOnsiteCOGS
 			_Customer = Value
 			If _Customer IsNot Nothing Then
 				Dim _CustomerDetailList As New CustomerDetailList
-				_CustomerDetailList.DBFind(CustomerDetailList.DBFindEnum.FindByEntityID, _Customer.EntityID)
+				_CustomerDetailList.DBFind(CustomerDetailList.DBFindEnum.ByEntityID, _Customer.EntityID)
 				If _CustomerDetailList.Count > 0 Then _CustomerDetail = _CustomerDetailList(0)
-				_Prices.DBFind(ProductPriceList.DBFindEnum.FindByPriceListID, _Customer.GetPricelist.PriceListID)
+				_Prices.DBFind(ProductPriceList.DBFindEnum.ByPriceListID, _Customer.GetPricelist.PriceListID)
 
 			End If
 		End Set
@@ -87,7 +87,7 @@ Public Class rptINVOnsiteCOGS
 		Set(ByVal Value As FinancialEntity)
 			_Inventory = Value
 			' Inventory cannot be Nothing, since its EntityID is read at once.
-			_InvProducts.DBFind(True, InventoryProductList.DBFindEnum.FindByEntityID, _Inventory.EntityID)
+			_InvProducts.DBFind(True, InventoryProductList.DBFindEnum.ByInventoryID, _Inventory.EntityID)
 		End Set
 	End Property
 
@@ -153,9 +153,9 @@ Public Class rptINVOnsiteCOGS
 		_BeginAccountChanges.SinceDate = StartDate
 		_EndAccountChanges.SinceDate = EndDate
 
-		_ProductAccounts.DBFind(True, AccountList.DBFindEnum.FindBySubtypeFirst, AccountList.AccountType.factGoodProducts)
-		_ProductAccounts.DBFind(False, AccountList.DBFindEnum.FindBySubtypeFirst, AccountList.AccountType.factGoodProductsQty)
-		_ProductAccounts.DBFind(False, AccountList.DBFindEnum.FindBySubtypeFirst, AccountList.AccountType.factGoodProductCOGS)
+		_ProductAccounts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.INCOME_CUSTOMERSITE_SALES)
+		_ProductAccounts.DBFind(False, AccountList.DBFindEnum.AllByType, AccountList.AccountType.INVENTORY_QTY_CUSTOMER_SALES)
+		_ProductAccounts.DBFind(False, AccountList.DBFindEnum.AllByType, AccountList.AccountType.EXPENSE_COGS)
 
 		_BeginAccountChanges.LoadChangesByAccountID(Globals.GlobalSettings.Database, False, 0, 99)
 		_EndAccountChanges.LoadChangesByAccountID(Globals.GlobalSettings.Database, False, 0, 99)
@@ -171,9 +171,9 @@ Public Class rptINVOnsiteCOGS
 		Dim _Details As New InventoryDetailList()
 		Dim _Customers As New FinancialEntityList()
 
-		_Products.DBFind(True, ProductList.DBFindEnum.FindByKIT, 0)
+		_Products.DBFind(True, ProductList.DBFindEnum.All, 0)
 
-		_VendorProducts.DBFind(VendorProductList.DBFindEnum.FindByProductID, 0)
+		_VendorProducts.DBFind(VendorProductList.DBFindEnum.All, 0)
 
 		For Each _Product As Product In _Products
 
@@ -181,12 +181,12 @@ Public Class rptINVOnsiteCOGS
 				Dim VendorProduct As VendorProduct
 				' Each product needs a match in the list loaded by the Inventory setter, because
 				' Vendor1ID is read from the match without a check.
-				Dim _InvProduct As InventoryProduct = _InvProducts.Find(InventoryProductList.FindEnum.FindByProductID, _Product.ProductID)
+				Dim _InvProduct As InventoryProduct = _InvProducts.Find(InventoryProductList.FindEnum.ByProductID, _Product.ProductID)
 
-				_Customers.DBFind(True, FinancialEntityList.DBFindEnum.FindByEntityID, _InvProduct.Vendor1ID)
+				_Customers.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _InvProduct.Vendor1ID)
 				If _Customers.Count > 0 Then
 					_VendorProducts.ActivateFilter("EntityID = " & _Customers(0).EntityID, "", DataViewRowState.CurrentRows)
-					VendorProduct = _VendorProducts.Find(VendorProductList.FindEnum.FindByProductID, _Product.ProductID, True)
+					VendorProduct = _VendorProducts.Find(VendorProductList.FindEnum.ByProductID, _Product.ProductID, True)
 					' Wholesale per piece is the vendor price over pieces per unit. For example,
 					' 24 / 12 = 2. A zero piece count or no vendor product stores 0 instead of
 					' dividing.
@@ -202,16 +202,16 @@ Public Class rptINVOnsiteCOGS
 				End If
 			End If
 
-			_Details.DBFind(True, InventoryDetailList.DBFindEnum.FindByProductIDWithDatelessForward, _Product.ProductID, EndDate)
+			_Details.DBFind(True, InventoryDetailList.DBFindEnum.ProductNearestAfterDate, _Product.ProductID, EndDate)
 			' The price comes from the first detail on or after EndDate, then from the latest one
 			' before it, then from the customer's price list. A product found in none of these
 			' gets 0.
 			If _Details.Count = 0 Then	' Get most recent on/before the date
-				_Details.DBFind(True, InventoryDetailList.DBFindEnum.FindByProductIDWithDatelessBackward, _Product.ProductID, EndDate)
+				_Details.DBFind(True, InventoryDetailList.DBFindEnum.ProductNearestBeforeDate, _Product.ProductID, EndDate)
 				If _Details.Count = 0 Then ' Must not be anything before the cutoff. Get price from current Price List
 					Dim _Price As ProductPrice
 
-					_Price = _Prices.Find(ProductPriceList.FindEnum.FindByProductID, _Product.ProductID)
+					_Price = _Prices.Find(ProductPriceList.FindEnum.ByProductID, _Product.ProductID)
 					If _Price Is Nothing Then
 						_RetailPrices.Add(_Product.ProductID, 0)
 					Else
@@ -232,9 +232,9 @@ Public Class rptINVOnsiteCOGS
 		Dim TransDetails As New InventoryDetailList
 		' Customer must be set before the report runs. Its EntityID is read here, and its price
 		' list was loaded by the setter.
-		Transactions.DBFind(TransactionList.DBFindEnum.FindByEntityPurchaser, _Customer.EntityID, 0, StartDate, EndDate)
+		Transactions.DBFind(TransactionList.DBFindEnum.CustomerInvoicesPostedByEntityID, _Customer.EntityID, 0, StartDate, EndDate)
 		For Each Trans As Transaction In Transactions
-			TransDetails.DBFind(False, InventoryDetailList.DBFindEnum.FindByTransactionIDWithEntityID, Trans.TransactionID)
+			TransDetails.DBFind(False, InventoryDetailList.DBFindEnum.ByTransactionID, Trans.TransactionID)
 		Next
 
 		Dim SalesTotal As Integer
@@ -308,7 +308,7 @@ Public Class rptINVOnsiteCOGS
 
 				' Determine wholesale
 				If UseCurrentWholesale = False Then
-					_ProductAccount = _ProductAccounts.Find(AccountList.AccountType.factGoodProducts, _Location, , _Product.ProductID)
+					_ProductAccount = _ProductAccounts.Find(AccountList.AccountType.INCOME_CUSTOMERSITE_SALES, _Location, Nothing, _Product.ProductID)
 					If _ProductAccount IsNot Nothing Then
 						' The beginning balance is the current balance minus everything posted
 						' since StartDate. For example, a balance of 500 with 120 posted since
@@ -317,7 +317,7 @@ Public Class rptINVOnsiteCOGS
 						_EndWholesale += _ProductAccount.Balance - _EndAccountChanges.GetBalanceChangeByID(_ProductAccount.AccountID, _ProductAccount.IsDebitBalance)
 					End If
 
-					_ProductAccount = _ProductAccounts.Find(AccountList.AccountType.factGoodProductCOGS, _Location, , _Product.ProductID)
+					_ProductAccount = _ProductAccounts.Find(AccountList.AccountType.EXPENSE_COGS, _Location, Nothing, _Product.ProductID)
 					If _ProductAccount IsNot Nothing Then
 						' The COGS account's change since StartDate minus its change since EndDate
 						' leaves only what was posted inside the period.
@@ -325,7 +325,7 @@ Public Class rptINVOnsiteCOGS
 					End If
 				End If
 
-				_ProductAccountQty = _ProductAccounts.Find(AccountList.AccountType.factGoodProductsQty, _Location, , _Product.ProductID)
+				_ProductAccountQty = _ProductAccounts.Find(AccountList.AccountType.INVENTORY_QTY_CUSTOMER_SALES, _Location, Nothing, _Product.ProductID)
 
 				If _ProductAccountQty IsNot Nothing Then
 					' Retail value is quantity on hand at each date times the single retail price

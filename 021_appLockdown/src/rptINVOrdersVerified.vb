@@ -38,7 +38,7 @@ Public Class rptINVOrdersVerified
             _CustomerEntities.ActivateFilter("", "CustomerEntityID ASC", System.Data.DataViewRowState.CurrentRows)
             _OrderEnumerator = _CustomerEntities.GetEnumerator
             ' Users are loaded here so Detail_Format can look up each order's verifier by UserID.
-            _Users.DBFind(UserList.DBFindEnum.dbUserID, 0)
+            _Users.DBFind(UserList.DBFindEnum.ByUserID, 0)
         End Set
     End Property
 
@@ -136,7 +136,7 @@ Public Class rptINVOrdersVerified
         Dim InventoryDetails As New InventoryDetailList
         Dim Record As InventoryDetail
         Dim CheckEmpty As Boolean = True
-        InventoryDetails.DBFind(True, InventoryDetailList.DBFindEnum.dbCustomerEntityID, _Order.CustomerEntityID)
+        InventoryDetails.DBFind(True, InventoryDetailList.DBFindEnum.ByCustomerEntityID, _Order.CustomerEntityID)
         ' PickListFilter runs before the emptiness check, so the check sees the list as
         ' PickListFilter leaves it.
         If GlobalSettings.UserOptions.IXVELIOOrderExportEnabled("") Then
@@ -242,7 +242,7 @@ Public Class rptINVOrdersVerified
         'From DessertOrder through query, the sku is the picklist number
         'Go through each itme looking for pick list num #
         For Each RecordItem In InventoryDetails
-            RecordItem.SKU = PriceList.Find(ProductPriceList.FindEnum.dbProductID, RecordItem.ProductID).PickList
+            RecordItem.SKU = PriceList.Find(ProductPriceList.FindEnum.ByProductID, RecordItem.ProductID).PickList
         Next
         'Activate filter sku = 0
         'This filter is done because if there is a words in sku and p.picklist = null

@@ -68,7 +68,7 @@ Public Class rptINVOutOfStock
             _ProductsToUse = _Products.Count
             _ProductsRemaining = _ProductsToUse
             FetchPrices()
-            _PriceLists.DBFind(libLockdown.PriceListList.DBFindEnum.ByStatus, 0)
+            _PriceLists.DBFind(libLockdown.PriceListList.DBFindEnum.All, 0)
         End Set
     End Property
 
@@ -561,7 +561,7 @@ Public Class rptINVOutOfStock
                 End If
                 _Shade = Not _Shade
 
-                _PriceList = _PriceLists.Find(libLockdown.PriceListList.FindEnum.ByPriceListID, _Price.PriceListID)
+                _PriceList = _PriceLists.Find(libLockdown.PriceListList.FindEnum.ByID, _Price.PriceListID)
                 lblCode.Text = _Product.OrderCode
                 lblProduct.Text = _Product.ShortDescription
                 lblPriceList.Text = _PriceList.Name

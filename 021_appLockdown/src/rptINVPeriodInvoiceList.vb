@@ -693,7 +693,7 @@ Public Class rptINVPeriodInvoiceList
         If _iPageNumber = 0 Then
             PageHeader.Visible = True
         Else
-            PageHeader.Visible = libLockdown.modLockdown.GlobalSettings.UserOptions.ShowReportHeaderFooter()
+            PageHeader.Visible = libLockdown.Globals.GlobalSettings.UserOptions.ShowReportHeaderFooter()
         End If
         ' The per-page title appears only from the second page on. The first page already shows
         ' lblTitle in the report header.
@@ -766,7 +766,7 @@ Public Class rptINVPeriodInvoiceList
         If _InvoicesEnumerator.MoveNext() Then
             eArgs.EOF = False
             _Invoice = _InvoicesEnumerator.Current
-            _InventoryDetails.DBFind(True, libLockdown.InventoryDetailList.DBFindEnum.dfByTransactionid, _Invoice.TransactionID)
+            _InventoryDetails.DBFind(True, libLockdown.InventoryDetailList.DBFindEnum.ByTransactionID, _Invoice.TransactionID)
         Else
             eArgs.EOF = True
         End If

@@ -141,7 +141,7 @@ Public Class rptINVPriceList
             _PriceList = value
             ' Prices are loaded as soon as the list is assigned, so set this before the report
             ' runs. Assigning Nothing throws here on PriceListID.
-            Call _Prices.DBFind(ProductPriceList.DBFindEnum.ListID, _PriceList.PriceListID)
+            Call _Prices.DBFind(ProductPriceList.DBFindEnum.ByPriceListID, _PriceList.PriceListID)
         End Set
     End Property
 
@@ -267,7 +267,7 @@ Public Class rptINVPriceList
 
         ' _Product is Nothing once FetchData has reached the end of the list.
         If _Product IsNot Nothing Then
-            Dim Price As ProductPrice = _Prices.Find(ProductPriceList.FindEnum.ProductID, _Product.ProductID)
+            Dim Price As ProductPrice = _Prices.Find(ProductPriceList.FindEnum.ByProductID, _Product.ProductID)
 
             lblBlank.Visible = True
             lblBlank.Text = "________"

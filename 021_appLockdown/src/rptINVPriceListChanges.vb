@@ -22,7 +22,7 @@ Public Class rptINVPriceListChanges
     ''' to tell its first pass from later ones.
     ''' </summary>
     Private _ProductEnumerator As ProductList.ProductsEnumerator
-    Private _PriceListEnumerator As PriceListList.PriceListEnumerator
+    Private _PriceListEnumerator As PriceListList.PriceListsEnumerator
 
     ''' <summary>
     ''' Counts page footers formatted in this run, so it is still 0 while the first page header

@@ -832,7 +832,7 @@ Public Class rptINVProductCompare
             ' loads it. The loop stops at the first invoice from a different day, and _Invoice
             ' keeps that invoice as the start of the next row.
             Do While Not _Invoice Is Nothing AndAlso _Invoice.DateFinalized.ToShortDateString = _LastInvoice.DateFinalized.ToShortDateString
-                _InvoiceDetails.DBFind(False, InvoiceDetailList.DBFindEnum.findInvoiceID, _Invoice.InvoiceID)
+                _InvoiceDetails.DBFind(False, InvoiceDetailList.DBFindEnum.ByInvoiceID, _Invoice.InvoiceID)
                 If _InvoiceEnumerator.MoveNext = True Then
                     _LastInvoice = _Invoice
                     _Invoice = _InvoiceEnumerator.Current

@@ -116,7 +116,7 @@ Public Class rptINVProductList2
     Private Sub GroupFooter1_Format(sender As Object, e As EventArgs) Handles GroupFooter1.Format
         ' A product missing from the list hides its footer line and leaves its amounts out of the
         ' grand totals.
-        Dim p As libLockdown.Product = Globals.GlobalSettings.AllProducts.Find(libLockdown.ProductList.FindEnum.ProductID, _GroupProductID)
+        Dim p As libLockdown.Product = Globals.GlobalSettings.AllProducts.Find(libLockdown.ProductList.FindEnum.ByProductID, _GroupProductID)
         If Not p Is Nothing Then
             lblCode.Text = p.OrderCode
             lblProduct.Text = p.ShortDescription

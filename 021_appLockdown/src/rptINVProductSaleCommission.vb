@@ -56,13 +56,13 @@ Public Class rptINVProductSaleCommission
             _Customer = value
             ' If the customer's price list is not found, _PriceList becomes Nothing and the footer
             ' stops the report with an exception.
-            _PriceLists.DBFind(libLockdown.PriceListList.DBFindEnum.dbBase, _Customer.GetCustomerDetail().PriceListID)
+            _PriceLists.DBFind(libLockdown.PriceListList.DBFindEnum.ByID, _Customer.GetCustomerDetail().PriceListID)
             If _PriceLists.Count > 0 Then
                 _PriceList = _PriceLists.Item(0)
             Else
                 _PriceList = Nothing
             End If
-            _CustPrices.DBFind(libLockdown.ProductPriceList.DBFindEnum.dbProductsByPriceList, _Customer.GetCustomerDetail().PriceListID)
+            _CustPrices.DBFind(libLockdown.ProductPriceList.DBFindEnum.ByPriceListID, _Customer.GetCustomerDetail().PriceListID)
             _CustomerDetail = _Customer.GetCustomerDetail()
         End Set
     End Property
@@ -126,16 +126,16 @@ Public Class rptINVProductSaleCommission
         Dim previous As Integer = 0
 
         Dim NonCollectTransactions As New libLockdown.TransactionList
-        NonCollectTransactions.DBFind(libLockdown.TransactionList.DBFindEnum.dbNonCollect, _Customer.EntityID, 0, _StartDate, _EndDate)
+        NonCollectTransactions.DBFind(libLockdown.TransactionList.DBFindEnum.CustomerInvoicesPostedByEntityIDNoCollect, _Customer.EntityID, 0, _StartDate, _EndDate)
 
         For Each nct In NonCollectTransactions
             If Not nct.IsVoided Then
-                _NonCollectInventoryDetails.DBFind(False, libLockdown.InventoryDetailList.DBFindEnum.dbByTransactionInline, nct.TransactionID)
+                _NonCollectInventoryDetails.DBFind(False, libLockdown.InventoryDetailList.DBFindEnum.ByTransactionID, nct.TransactionID)
                 ' The count is compared with the count after the previous transaction. The
                 ' fallback query therefore runs only when the inline lookup added no rows for this
                 ' transaction.
                 If _NonCollectInventoryDetails.Count = previous Then
-                    _NonCollectInventoryDetails.DBFind(False, libLockdown.InventoryDetailList.DBFindEnum.dbByTransaction, nct.TransactionID)
+                    _NonCollectInventoryDetails.DBFind(False, libLockdown.InventoryDetailList.DBFindEnum.ByTransactionID, nct.TransactionID)
                 End If
                 previous = _NonCollectInventoryDetails.Count
             End If
@@ -146,13 +146,13 @@ Public Class rptINVProductSaleCommission
         previous = 0
 
         Dim CollectTransactions As New libLockdown.TransactionList
-        CollectTransactions.DBFind(libLockdown.TransactionList.DBFindEnum.dbCollect, _Customer.EntityID, 0, _StartDate, _EndDate)
+        CollectTransactions.DBFind(libLockdown.TransactionList.DBFindEnum.CustomerInvoicesPostedByEntityIDOnlyCollect, _Customer.EntityID, 0, _StartDate, _EndDate)
 
         For Each ct In CollectTransactions
             If Not ct.IsVoided Then
-                _CollectInventoryDetails.DBFind(False, libLockdown.InventoryDetailList.DBFindEnum.dbByTransactionInline, ct.TransactionID)
+                _CollectInventoryDetails.DBFind(False, libLockdown.InventoryDetailList.DBFindEnum.ByTransactionID, ct.TransactionID)
                 If _CollectInventoryDetails.Count = previous Then
-                    _CollectInventoryDetails.DBFind(False, libLockdown.InventoryDetailList.DBFindEnum.dbByTransaction, ct.TransactionID)
+                    _CollectInventoryDetails.DBFind(False, libLockdown.InventoryDetailList.DBFindEnum.ByTransactionID, ct.TransactionID)
                 End If
                 previous = _CollectInventoryDetails.Count
             End If
@@ -209,7 +209,7 @@ Public Class rptINVProductSaleCommission
                 Me.Detail.Visible = True
 
                 Dim tmpProductPrice As libLockdown.ProductPrice
-                tmpProductPrice = _CustPrices.Find(libLockdown.ProductPriceList.FindEnum.PID, _Product.ProductID)
+                tmpProductPrice = _CustPrices.Find(libLockdown.ProductPriceList.FindEnum.ByProductID, _Product.ProductID)
                 ' A product missing from the customer's price list stops the whole report, not
                 ' just this row.
                 If tmpProductPrice Is Nothing Then
@@ -234,10 +234,10 @@ Public Class rptINVProductSaleCommission
                     Dim iBasePrice As Integer
                     ' The four add-taxes methods compute a base price from the taxable amount.
                     ' Every other method uses gross sales.
-                    If _PriceList.MarkupMethod = libLockdown.PriceList.MarkupMethodEnum.AddTaxesToProductPriceLessTaxes OrElse _
-                        _PriceList.MarkupMethod = libLockdown.PriceList.MarkupMethodEnum.AddTaxesToProductPriceRedistribute OrElse _
-                        _PriceList.MarkupMethod = libLockdown.PriceList.MarkupMethodEnum.addTaxesToProductPriceLessCommission OrElse _
-                        _PriceList.MarkupMethod = libLockdown.PriceList.MarkupMethodEnum.AddTaxesToProductPriceHeaderTotal Then
+                    If _PriceList.MarkupMethod = libLockdown.PriceList.MarkupMethodEnum.MarkupPercentageAndTax OrElse _
+                        _PriceList.MarkupMethod = libLockdown.PriceList.MarkupMethodEnum.MarkonPercentageAndTax OrElse _
+                        _PriceList.MarkupMethod = libLockdown.PriceList.MarkupMethodEnum.CopySitePriceToAllAndTax OrElse _
+                        _PriceList.MarkupMethod = libLockdown.PriceList.MarkupMethodEnum.SiteMarkonPercentageAndTaxAndResMarkupAndTax Then
                         iBasePrice = _CustomerDetail.GetBasePrice(tmpProductPrice, iTotalTaxable, 0, 0, 0, 0, 0, 0, 0, 0, 0)
                     Else
                         iBasePrice = iTotalSales
@@ -276,10 +276,10 @@ Public Class rptINVProductSaleCommission
                     iTotalTaxableCollect = iTotalSalesTaxableCollect - iTotalTaxExemptTaxableCollect
 
                     Dim iBasePriceWeb As Integer
-                    If _PriceList.MarkupMethod = libLockdown.PriceList.MarkupMethodEnum.AddTaxesToProductPriceLessTaxes OrElse _
-                        _PriceList.MarkupMethod = libLockdown.PriceList.MarkupMethodEnum.AddTaxesToProductPriceRedistribute OrElse _
-                        _PriceList.MarkupMethod = libLockdown.PriceList.MarkupMethodEnum.addTaxesToProductPriceLessCommission OrElse _
-                        _PriceList.MarkupMethod = libLockdown.PriceList.MarkupMethodEnum.AddTaxesToProductPriceHeaderTotal Then
+                    If _PriceList.MarkupMethod = libLockdown.PriceList.MarkupMethodEnum.MarkupPercentageAndTax OrElse _
+                        _PriceList.MarkupMethod = libLockdown.PriceList.MarkupMethodEnum.MarkonPercentageAndTax OrElse _
+                        _PriceList.MarkupMethod = libLockdown.PriceList.MarkupMethodEnum.CopySitePriceToAllAndTax OrElse _
+                        _PriceList.MarkupMethod = libLockdown.PriceList.MarkupMethodEnum.SiteMarkonPercentageAndTaxAndResMarkupAndTax Then
                         iBasePriceWeb = _CustomerDetail.GetBasePriceWeb(tmpProductPrice, iTotalTaxableCollect, 0, 0, 0, 0, 0, 0, 0, 0, 0)
                     Else
                         iBasePriceWeb = iTotalSalesCollect
@@ -353,20 +353,20 @@ Public Class rptINVProductSaleCommission
             Throw New System.Exception("The customer site does not have a Price list assigned.")
         End If
         Select Case _PriceList.MarkupMethod
-            Case libLockdown.PriceList.MarkupMethodEnum.SPFAddTax
+            Case libLockdown.PriceList.MarkupMethodEnum.CopySitePriceToResidentAndWebAndTax
                 ' This extracts the tax already contained in a tax-inclusive amount: taxable ×
                 ' rate / (1 + rate). For example, 10600 at 0.06 gives 10600 / 17.667 = 600.
                 iSalesTax = (_TotalTaxableSalesCollect + _TotalTaxableSalesNonCollect) / ((1 / _PriceList.TaxRatePercentDefault) + 1)
                 ' A rate of 0.06 displays as "6 %".
                 Me.lblSalesTaxLabel.Text = (_PriceList.TaxRatePercentDefault * 100) & " %  Sales Tax:"
                 Me.lblSalesTax.Text = MoneyFormat(iSalesTax * -1)
-            Case libLockdown.PriceList.MarkupMethodEnum.AddTaxesToProductPriceLessSalesTaxReverseAndCommission
+            Case libLockdown.PriceList.MarkupMethodEnum.CopySitePriceToResidentAndVendAndTax
                 ' This gives the same result as the SPFAddTax formula: 10600 − 10600 / 1.06 = 600.
                 iSalesTax = _TotalTaxableSalesCollect + _TotalTaxableSalesNonCollect - ((_TotalTaxableSalesCollect + _TotalTaxableSalesNonCollect) / (1 + _PriceList.TaxRatePercentDefault))
                 Me.lblSalesTaxLabel.Text = (_PriceList.TaxRatePercentDefault * 100) & " %  Sales Tax:"
                 Me.lblSalesTax.Text = MoneyFormat(iSalesTax * -1)
-            Case libLockdown.PriceList.MarkupMethodEnum.AddTaxesToProductPriceLessTaxes, libLockdown.PriceList.MarkupMethodEnum.AddTaxesToProductPriceRedistribute, _
-                    libLockdown.PriceList.MarkupMethodEnum.addTaxesToProductPriceLessCommission, libLockdown.PriceList.MarkupMethodEnum.AddTaxesToProductPriceHeaderTotal
+            Case libLockdown.PriceList.MarkupMethodEnum.MarkupPercentageAndTax, libLockdown.PriceList.MarkupMethodEnum.MarkonPercentageAndTax, _
+                    libLockdown.PriceList.MarkupMethodEnum.CopySitePriceToAllAndTax, libLockdown.PriceList.MarkupMethodEnum.SiteMarkonPercentageAndTaxAndResMarkupAndTax
 
                 ' Here tax is added forward on the base-price buckets. Each of the eight amounts
                 ' is computed only when its rate is non-zero.

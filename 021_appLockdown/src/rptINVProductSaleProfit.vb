@@ -128,14 +128,14 @@ Public Class rptINVProductSaleProfit
             ' Sales accounts are loaded only when actual sales are shown. Resident price reads
             ' invoice details instead.
             If Not _ShowResidentPrice Then
-                _CustProdSalesAccts.DBFind(True, AccountList.DBFindEnum.RevenueOrOpExpAccounts, AccountList.AccountType.Sales)
+                _CustProdSalesAccts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.INCOME_CUSTOMERSITE_SALES)
             Else
                 _FilteredCustProdSalesAccts = Nothing
             End If
             ' COGS accounts are loaded only for plain cost. Average cost is worked out from the
             ' inventory accounts.
             If Not _ShowAvgCost Then
-                _COGSAccts.DBFind(True, AccountList.DBFindEnum.RevenueOrOpExpAccounts, AccountList.AccountType.COGS)
+                _COGSAccts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.EXPENSE_COGS)
             Else
                 _COGSAccts = Nothing
             End If
@@ -1179,7 +1179,7 @@ Public Class rptINVProductSaleProfit
                     Next tmpAccount
 
                     For Each newInvLoc In _InventoryLocations
-                        tmpAccount = _COGSAccts.Find(AccountList.AccountType.COGS, newInvLoc, Nothing, _Product.ProductID)
+                        tmpAccount = _COGSAccts.Find(AccountList.AccountType.EXPENSE_COGS, newInvLoc, Nothing, _Product.ProductID)
                         If tmpAccount IsNot Nothing Then
                             Cost += _AccountChanges.GetBalanceChangeByID(tmpAccount.AccountID, tmpAccount.IsDebitBalance)
                         End If
@@ -1236,7 +1236,7 @@ Public Class rptINVProductSaleProfit
 
             ' This selects the current product's merchandise inventory accounts, so the balance in
             ' Detail covers only this product.
-            zFilter = "SubAccountKey = " & _Product.ProductID & " AND AccountNumber = " & AccountList.AccountType.MdseInventory
+            zFilter = "SubAccountKey = " & _Product.ProductID & " AND AccountNumber = " & AccountList.AccountType.INVENTORY_QTY_ONHAND
             _FilteredProductAccounts.ActivateFilter(zFilter)
             If _ShowAvgCost = False Then
                 _ProductAccountsNOFILT.ActivateFilter(zFilter)
@@ -1244,7 +1244,7 @@ Public Class rptINVProductSaleProfit
             If _ShowResidentPrice = False Then
                 ' Sales accounts are keyed to the product in the same way, under the Sales account
                 ' number.
-                zFilter = "SubAccountKey = " & _Product.ProductID & " AND AccountNumber = " & AccountList.AccountType.Sales
+                zFilter = "SubAccountKey = " & _Product.ProductID & " AND AccountNumber = " & AccountList.AccountType.INCOME_CUSTOMERSITE_SALES
                 _FilteredCustProdSalesAccts.ActivateFilter(zFilter)
             End If
         Else

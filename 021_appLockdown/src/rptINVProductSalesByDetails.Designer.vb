@@ -634,7 +634,7 @@ Public Class rptINVProductSalesByDetails
         If _iPageNumber = 0 Then
             PageHeader.Visible = True
         Else
-            PageHeader.Visible = modLockdown.GetUserOptions.ShowReportHeaderFooter("")
+            PageHeader.Visible = GlobalSettings.UserOptions.ShowReportHeaderFooter("")
         End If
 
         If Me.ProductSalesOnlyQty = True Then

@@ -107,8 +107,8 @@ Public Class rptINVProductSalesCOGS
             _ProductEnumerator = _Products.GetLockedEnumerator
 
             If Globals.GlobalSettings.UserOptions.HandheldEnable("") = False Then
-                _CustProdSalesAccts.DBFind(True, AccountList.DBFindEnum.ACCOUNTTYPE, AccountList.AccountType.atCashIncome)
-                _COGSAccts.DBFind(True, AccountList.DBFindEnum.ACCOUNTTYPE, AccountList.AccountType.atCOGSSales)
+                _CustProdSalesAccts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.INCOME_CUSTOMERSITE_SALES)
+                _COGSAccts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.EXPENSE_COGS)
                 CustomerFilter()
 
             Else
@@ -116,13 +116,13 @@ Public Class rptINVProductSalesCOGS
                 Dim iTransList As New TransactionList
 
                 If _Customers Is Nothing OrElse _Customers.Count = 0 Then
-                    _Customers.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroupID, FinancialEntity.EntityGroupEnum.eCustomer)
+                    _Customers.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Customer)
                 End If
 
                 Dim oCustomer As FinancialEntity
 
                 For Each oCustomer In _Customers
-                    _InventoryDetails.DBFind(False, InventoryDetailList.DBFindEnum.Report, 0, oCustomer.EntityID, StartDate, EndDate)
+                    _InventoryDetails.DBFind(False, InventoryDetailList.DBFindEnum.All, 0, oCustomer.EntityID, StartDate, EndDate)
                 Next
 
             End If
@@ -251,7 +251,7 @@ Public Class rptINVProductSalesCOGS
 
             ' The lookup throws rather than printing a row without last-cost data.
             If Not _LastCostInventoryLocation Is Nothing Then
-                oCustProduct = CType(Globals.GlobalSettings.InventoryProducts.Item(_LastCostInventoryLocation.EntityID), InventoryProductList).Find(InventoryProductList.FindEnum.ProductID, _Product.ProductID)
+                oCustProduct = CType(Globals.GlobalSettings.InventoryProducts.Item(_LastCostInventoryLocation.EntityID), InventoryProductList).Find(InventoryProductList.FindEnum.ByProductID, _Product.ProductID)
 
                 If oCustProduct Is Nothing Then
                     Throw New Exception("Could not find inventory specific data for the product " & _Product.OrderCode & " " & _Product.ShortDescription)
@@ -293,10 +293,10 @@ Public Class rptINVProductSalesCOGS
                             iUnits += _IndInventoryDetail.QtyOrdered
                             iCostUnits += _IndInventoryDetail.QtyOrdered
 
-                            If _IndInventoryDetail.Type = clDatabase.InventoryDetail.InventoryDetailType.CASH_SALES Then
+                            If _IndInventoryDetail.Type = InventoryDetail.InventoryDetailType.InventorySale Then
                                 iSalesIncome += _IndInventoryDetail.ResidentSubTotalAmount
                                 _TotalTaxCollectedSeparately += _IndInventoryDetail.ResidentTaxAmount
-                            ElseIf _IndInventoryDetail.Type = clDatabase.InventoryDetail.InventoryDetailType.ACCOUNT_SALES Then
+                            ElseIf _IndInventoryDetail.Type = InventoryDetail.InventoryDetailType.ResidentOrder Then
 
                                 ' Account sales after the upgrade date use the order total and add
                                 ' nothing to the separately collected tax. Earlier ones use
@@ -354,12 +354,12 @@ Public Class rptINVProductSalesCOGS
 
                         Dim oKitProdList As New KitProductsList
                         Dim oProdList As New ProductList
-                        oProdList.DBFind(True, ProductList.DBFindEnum.GetAll, 0)
-                        oKitProdList.DBFind(KitProductsList.DBFindEnum.byKitProductID, _Product.ProductID)
+                        oProdList.DBFind(True, ProductList.DBFindEnum.All, 0)
+                        oKitProdList.DBFind(KitProductsList.DBFindEnum.ByKitID, _Product.ProductID)
 
                         For Each oKitItem In oKitProdList
                             Dim oPart As Product
-                            oPart = oProdList.Find(ProductList.FindEnum.ProductID, oKitItem.PartProductID)
+                            oPart = oProdList.Find(ProductList.FindEnum.ByProductID, oKitItem.PartProductID)
                             ' A kit's cost is summed over its parts as units * part cost * part
                             ' quantity. For example, 10 kits with a part costing 3 and used twice
                             ' give 60.
@@ -375,14 +375,14 @@ Public Class rptINVProductSalesCOGS
                     If _Product.IsKit = True Then
                         Dim oKitProdList As New KitProductsList
                         Dim oProdList As New ProductList
-                        oKitProdList.DBFind(KitProductsList.DBFindEnum.byKitProductID, _Product.ProductID)
-                        oProdList.DBFind(True, ProductList.DBFindEnum.GetAll, 0)
+                        oKitProdList.DBFind(KitProductsList.DBFindEnum.ByKitID, _Product.ProductID)
+                        oProdList.DBFind(True, ProductList.DBFindEnum.All, 0)
                         For Each oKitItem In oKitProdList
                             Dim oPart As Product
                             Dim oCustPart As InventoryProduct
-                            oPart = oProdList.Find(ProductList.FindEnum.ProductID, oKitItem.PartProductID)
+                            oPart = oProdList.Find(ProductList.FindEnum.ByProductID, oKitItem.PartProductID)
 
-                            oCustPart = CType(Globals.GlobalSettings.InventoryProducts.Item(_LastCostInventoryLocation.EntityID), InventoryProductList).Find(InventoryProductList.FindEnum.ProductID, oPart.ProductID)
+                            oCustPart = CType(Globals.GlobalSettings.InventoryProducts.Item(_LastCostInventoryLocation.EntityID), InventoryProductList).Find(InventoryProductList.FindEnum.ByProductID, oPart.ProductID)
 
                             If oCustPart Is Nothing Then
                                 Throw New Exception("Could not find inventory specific data for product " & oPart.OrderCode & " " & oPart.ShortDescription)
@@ -400,7 +400,7 @@ Public Class rptINVProductSalesCOGS
                 Else
                     For Each oLocation In Me.InventoryLocations
                         ' A location without a COGS account for this product adds nothing.
-                        oAcct = _COGSAccts.Find(AccountList.AccountType.atCOGSSales, oLocation, Nothing, _Product.ProductID, 0, False)
+                        oAcct = _COGSAccts.Find(AccountList.AccountType.EXPENSE_COGS, oLocation, Nothing, _Product.ProductID, 0, False)
 
                         If Not oAcct Is Nothing Then
                             iCost += _AccountChanges.GetBalanceChangeByID(oAcct.AccountID, oAcct.IsDebitBalance)
@@ -447,13 +447,13 @@ Public Class rptINVProductSalesCOGS
             ' These filters narrow the lists to the current product's inventory-site and
             ' cash-sales accounts, which Detail_Format then sums.
             sFilter = "SubAccountKey = " & _Product.ProductID & _
-                " AND AccountNumber = " & AccountList.AccountNumbers.INVENTORY_SITE
+                " AND AccountNumber = " & AccountList.AccountType.INVENTORY_QTY_CUSTOMER_SALES
 
             _FilteredProductAccounts.ActivateFilter(sFilter, "", DataViewRowState.CurrentRows)
             _ProductAccountsNOFILT.ActivateFilter(sFilter, "", DataViewRowState.CurrentRows)
 
             sFilter = "SubAccountKey = " & _Product.ProductID & _
-                " AND AccountNumber = " & AccountList.AccountNumbers.CASH_SALES
+                " AND AccountNumber = " & AccountList.AccountType.INCOME_CUSTOMERSITE_SALES
 
             _FilteredCustProdSalesAccts.ActivateFilter(sFilter, "", DataViewRowState.CurrentRows)
 
@@ -486,20 +486,20 @@ Public Class rptINVProductSalesCOGS
             For Each oCustomer In _Customers
                 oCustomerDetail = _CustomerDetails.Find(oCustomer.EntityID)
 
-                oClist.DBFind(PriceListList.DBFindEnum.PriceListID, oCustomerDetail.PriceListID)
+                oClist.DBFind(PriceListList.DBFindEnum.ByID, oCustomerDetail.PriceListID)
                 If oClist.Count > 0 Then
                     Select Case oClist.Item(0).MarkupMethod
-                        Case PriceList.MarkupMethodEnum.TAXBOTH, PriceList.MarkupMethodEnum.TAXSEPARATE, PriceList.MarkupMethodEnum.TAXSEPSTANDARDMARKUP, PriceList.MarkupMethodEnum.TAXSTANDARDMARKUP
+                        Case PriceList.MarkupMethodEnum.MarkupPercentageAndTax, PriceList.MarkupMethodEnum.MarkonPercentageAndTax, PriceList.MarkupMethodEnum.CopySitePriceToAllAndTax, PriceList.MarkupMethodEnum.SiteMarkonPercentageAndTaxAndResMarkupAndTax
                             ' The customer's running total is divided by (1 / TaxRatePercent + 1).
                             ' With a total of 1100 and TaxRatePercent 10, this adds 1100 / 1.1 =
                             ' 1000. The result is converted to Integer.
                             iTotalSales += _CustomerTotals(oCustomer.EntityID) / ((1 / oCustomerDetail.TaxRatePercent) + 1)
                             bTaxanable = True
-                        Case PriceList.MarkupMethodEnum.UNTAXBOTH
+                        Case PriceList.MarkupMethodEnum.NoMarkup
 
-                        Case PriceList.MarkupMethodEnum.UNTAXFLATMARKDOWN
+                        Case PriceList.MarkupMethodEnum.MarkupPercentage
 
-                        Case PriceList.MarkupMethodEnum.UNTAXINCLWITHSEP
+                        Case PriceList.MarkupMethodEnum.ManualWithCommissionTax
                             iTotalSales -= _TotalTaxCollectedSeparately
                             bTaxanable = True
 

@@ -131,7 +131,7 @@ Public Class rptINVProductSalesCOGSAlt
             ' ReportFooter_Format finds each customer in it.
             _Customers = value
             'Fetch the customer details for these customers for the specified price list details
-            _CustomerDetails.DBFind(CustomerDetailList.DBFindEnum.fkeyEntityID, 0)
+            _CustomerDetails.DBFind(CustomerDetailList.DBFindEnum.All, 0)
         End Set
     End Property
 
@@ -181,21 +181,21 @@ Public Class rptINVProductSalesCOGSAlt
 
             Dim TransactionList As TransactionList
             If GlobalSettings.UserOptions.HandheldEnable = False Then
-                _CustProdSalesAccts.DBFind(True, AccountList.DBFindEnum.enumCompoundDebitorCredit, AccountList.AccountType.CustomerProductSales)
-                _COGSAccts.DBFind(True, AccountList.DBFindEnum.enumCompoundDebitorCredit, AccountList.AccountType.GeneralExpense)
+                _CustProdSalesAccts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.INCOME_CUSTOMERSITE_SALES)
+                _COGSAccts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.EXPENSE_COGS)
                 CustomerFilter()
             Else
                 TransactionList = New TransactionList
                 'Find all the customer inventory on hand
                 If _Customers Is Nothing OrElse _Customers.Count = 0 Then
                     If _Customers Is Nothing Then _Customers = New FinancialEntityList
-                    _Customers.DBFind(True, FinancialEntityList.DBFindEnum.fkeyEntityGroupCode, FinancialEntity.EntityGroupEnum.Customer)
+                    _Customers.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Customer)
                 End If
                 Dim Customer As FinancialEntity
                 For Each Customer In _Customers
                     ' Adds each customer's inventory details into the one shared list.
                     ' Detail_Format later filters that list by CustomerSiteID.
-                    _InventoryDetails.DBFind(False, InventoryDetailList.DBFindEnum.enumInventoryPoolID, 0, Customer.EntityID, StartDate, EndDate)
+                    _InventoryDetails.DBFind(False, InventoryDetailList.DBFindEnum.All, 0, Customer.EntityID, StartDate, EndDate)
                 Next
             End If
         End Set
@@ -336,7 +336,7 @@ Public Class rptINVProductSalesCOGSAlt
         ' When a last-cost location is set, every product must have inventory data there or the
         ' report stops. InventoryProduct is read again for the last-cost figure below.
         If Not _LastCostInventoryLocation Is Nothing Then
-            InventoryProduct = CType(GlobalSettings.InventoryProducts(_LastCostInventoryLocation.EntityID), InventoryProductList).Find(InventoryProductList.FindEnum.productID, _Product.ProductID)
+            InventoryProduct = CType(GlobalSettings.InventoryProducts(_LastCostInventoryLocation.EntityID), InventoryProductList).Find(InventoryProductList.FindEnum.ByProductID, _Product.ProductID)
             If InventoryProduct Is Nothing Then
                 Throw New Exception("Could not find inventory specific data for the product " & _Product.OrderCode & " " & _Product.ShortDescription)
             End If
@@ -355,9 +355,9 @@ Public Class rptINVProductSalesCOGSAlt
             For Each CustomerEntity In _Customers
                 'first pull qty from current 5 products, then check to see if there were any transactions using the older version to show qty for those products
                 If EndDate < GlobalSettings.UserOptions.Version5UpgradeDate Then
-                    sActiveFilter = " AND Type=" & InventoryDetail.InventoryDetailType.Adjmt_Prod_Sale
+                    sActiveFilter = " AND Type=" & InventoryDetail.InventoryDetailType.ResidentOrder
                 Else
-                    sActiveFilter = " AND Type=" & InventoryDetail.InventoryDetailType.Adjmt_Ext_Prod_Sale
+                    sActiveFilter = " AND Type=" & InventoryDetail.InventoryDetailType.InventorySale
                 End If
                 _InventoryDetails.ActivateFilter("ProductOrderCode=" & _Product.OrderCode & sActiveFilter & " AND CustomerSiteID = " & CustomerEntity.EntityID, "", DataViewRowState.CurrentRows)
                 ' If nothing matches the typed filter, it falls back to every row for the product
@@ -372,13 +372,13 @@ Public Class rptINVProductSalesCOGSAlt
                     If _IndInventoryDetail.ProductID = _Product.ProductID Then
                         dgBalanceChange += _IndInventoryDetail.QtyOrdered
                         dgTotalQty += _IndInventoryDetail.QtyOrdered
-                        If _IndInventoryDetail.Type = InventoryDetail.InventoryDetailType.Adjmt_Ext_Prod_Sale Then
+                        If _IndInventoryDetail.Type = InventoryDetail.InventoryDetailType.InventorySale Then
                             dgTotalSalesAmount += _IndInventoryDetail.ResidentSubTotalAmount
                             ' Separately collected tax builds up across all products and
                             ' customers. The FormulaKeystone footer case subtracts it.
                             _TotalTaxCollectedSeparately += _IndInventoryDetail.ResidentTaxAmount
                         Else
-                            If _IndInventoryDetail.Type = InventoryDetail.InventoryDetailType.Adjmt_Prod_Sale Then
+                            If _IndInventoryDetail.Type = InventoryDetail.InventoryDetailType.ResidentOrder Then
                                 ' Rows dated after the upgrade date use the unit order total and
                                 ' add no separate tax.
                                 If _IndInventoryDetail.DateOrdered > GlobalSettings.UserOptions.Version5UpgradeDate Then
@@ -432,12 +432,12 @@ Public Class rptINVProductSalesCOGSAlt
                     Dim Product As Product
 
                     ' Loads the full product list once per kit row, so it can look up each part.
-                    ProductsList.DBFind(True, ProductList.DBFindEnum.enumAll, 0)
+                    ProductsList.DBFind(True, ProductList.DBFindEnum.All, 0)
 
-                    KitProductsList.DBFind(KitProductsList.DBFindEnum.ProductFind, _Product.ProductID)
+                    KitProductsList.DBFind(KitProductsList.DBFindEnum.ByKitID, _Product.ProductID)
 
                     For Each KitProduct As KitProducts In KitProductsList
-                        Product = ProductsList.Find(ProductList.FindEnum.productID, KitProduct.PartProductID)
+                        Product = ProductsList.Find(ProductList.FindEnum.ByProductID, KitProduct.PartProductID)
                         ' Kit cost is each part's average cost times its quantity per kit, times
                         ' kits sold. For example, parts costing 300 x 2 and 150 x 1 make 750 per
                         ' kit, and 4 kits give 3000.
@@ -456,13 +456,13 @@ Public Class rptINVProductSalesCOGSAlt
                         Dim KitInventoryProduct As InventoryProduct
                         Dim ProductList As New ProductList
 
-                        KitProductsList.DBFind(KitProductsList.DBFindEnum.ProductFind, _Product.ProductID)
-                        ProductList.DBFind(True, ProductList.DBFindEnum.enumAll, 0)
+                        KitProductsList.DBFind(KitProductsList.DBFindEnum.ByKitID, _Product.ProductID)
+                        ProductList.DBFind(True, ProductList.DBFindEnum.All, 0)
 
                         For Each KitProduct As KitProducts In KitProductsList
-                            Product = ProductList.Find(ProductList.FindEnum.productID, KitProduct.PartProductID)
+                            Product = ProductList.Find(ProductList.FindEnum.ByProductID, KitProduct.PartProductID)
                             ' ShowLastCost with kits needs LastCostInventoryLocation set.
-                            KitInventoryProduct = CType(GlobalSettings.InventoryProducts(_LastCostInventoryLocation.EntityID), InventoryProductList).Find(InventoryProductList.FindEnum.productID, Product.ProductID)
+                            KitInventoryProduct = CType(GlobalSettings.InventoryProducts(_LastCostInventoryLocation.EntityID), InventoryProductList).Find(InventoryProductList.FindEnum.ByProductID, Product.ProductID)
                             If KitInventoryProduct Is Nothing Then
                                 Throw New Exception("Could not find inventory specific data for product " & Product.OrderCode & " " & Product.ShortDescription)
                             End If
@@ -479,7 +479,7 @@ Public Class rptINVProductSalesCOGSAlt
                     For Each InventoryLocation As FinancialEntity In InventoryLocations
                         ' COGS is the balance change of the product's GeneralExpense account at
                         ' each inventory location, summed.
-                        Account = _COGSAccts.Find(AccountList.AccountType.GeneralExpense, InventoryLocation, Nothing, _Product.ProductID, 0, False)
+                        Account = _COGSAccts.Find(AccountList.AccountType.EXPENSE_COGS, InventoryLocation, Nothing, _Product.ProductID, 0, False)
                         If Account IsNot Nothing Then
                             dgTotalCostAmount += _AccountChanges.GetBalanceChangeByID(Account.AccountID, Account.IsDebitBalance)
                         End If
@@ -592,9 +592,9 @@ Public Class rptINVProductSalesCOGSAlt
             Else
                 For Each IndFilteredLocation In _Customers
                     If EndDate < GlobalSettings.UserOptions.Version5UpgradeDate Then
-                        sActiveFilter = " AND Type=" & InventoryDetail.InventoryDetailType.Adjmt_Prod_Sale
+                        sActiveFilter = " AND Type=" & InventoryDetail.InventoryDetailType.ResidentOrder
                     Else
-                        sActiveFilter = " AND Type=" & InventoryDetail.InventoryDetailType.Adjmt_Ext_Prod_Sale
+                        sActiveFilter = " AND Type=" & InventoryDetail.InventoryDetailType.InventorySale
                     End If
                     _InventoryDetails.ActivateFilter("ProductOrderCode=" & Product.OrderCode & sActiveFilter & " AND CustomerSiteID = " & IndFilteredLocation.EntityID, "", DataViewRowState.CurrentRows)
                     If _InventoryDetails.Count = 0 Then 'if there aren't any transactions in the ver5 database tables use the old db tables
@@ -637,17 +637,17 @@ Public Class rptINVProductSalesCOGSAlt
         If _ShowLastCost AndAlso _Customers.Count < 2 AndAlso GlobalSettings.UserOptions.HandheldEnable = True Then 'Only show Gross Sales - Tax when a single customer on printed on report and when it is a mobile inventory tracking report
             For Each customer As FinancialEntity In _Customers
                 customerDetail = _CustomerDetails.Find(customer.EntityID)
-                LpriceList.DBFind(PriceListList.DBFindEnum.fkeyPriceListCode, customerDetail.PriceListID)
+                LpriceList.DBFind(PriceListList.DBFindEnum.ByID, customerDetail.PriceListID)
                 If LpriceList.Count > 0 Then
                     Select Case LpriceList(0).MarkupMethod
-                        Case PriceList.MarkupMethodEnum.GrossProfitMargin, PriceList.MarkupMethodEnum.GrossProfitMarkup, PriceList.MarkupMethodEnum.RetailMinus, PriceList.MarkupMethodEnum.RetailPlus
+                        Case PriceList.MarkupMethodEnum.MarkupPercentageAndTax, PriceList.MarkupMethodEnum.MarkonPercentageAndTax, PriceList.MarkupMethodEnum.CopySitePriceToAllAndTax, PriceList.MarkupMethodEnum.SiteMarkonPercentageAndTaxAndResMarkupAndTax
                             ' Dividing by (1 / r + 1) equals total x r / (1 + r). For example, r =
                             ' 0.08 and a total of 10800 give 800.
                             lTaxableSales += _CustomerTotals(customer.EntityID) / ((1 / customerDetail.TaxRatePercent) + 1)
                             GrossSalesTax = True
-                        Case PriceList.MarkupMethodEnum.AverageCost
-                        Case PriceList.MarkupMethodEnum.LastCost
-                        Case PriceList.MarkupMethodEnum.FormulaKeystone
+                        Case PriceList.MarkupMethodEnum.NoMarkup
+                        Case PriceList.MarkupMethodEnum.MarkupPercentage
+                        Case PriceList.MarkupMethodEnum.ManualWithCommissionTax
                             ' Subtracts here and shows the negated value, so the collected tax
                             ' prints as a positive amount. Gross sales less tax then equals total
                             ' sales plus the tax collected.

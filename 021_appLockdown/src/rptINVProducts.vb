@@ -667,7 +667,7 @@ Public Class rptINVProducts
     Private Sub rptTransactions_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles Me.ReportStart
         Dim trips As PriceListList = New PriceListList
 
-        trips.DBFind(True, PriceListList.DBFindEnum.BuildFromInvoiceDetailUniqueIDList, InvoiceDetails.BuildUniqueIDList(0), True)
+        trips.DBFind(True, PriceListList.DBFindEnum.ByIDList, InvoiceDetails.BuildUniqueIDList(0), True)
 
         For Each trip As PriceList In trips
             _ShowTax = _ShowTax OrElse trip.IsTaxable

@@ -62,7 +62,7 @@ Public Class rptINVProductupcs
         _iPageNumber = 0
         ' Loads all UPC records once at start. FetchData then narrows them per product with a
         ' filter.
-        Call _ProductUPCs.DBFind(ProductUPCList.DBFindEnum.MatchAll, 0)
+        Call _ProductUPCs.DBFind(ProductUPCList.DBFindEnum.All, 0)
         Call FormatHeader(ReportHeader)
         Call FormatPageFooter(PageFooter)
         Call FormatPageHeader(PageHeader)

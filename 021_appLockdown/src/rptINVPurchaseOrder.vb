@@ -94,9 +94,9 @@ Public Class rptINVPurchaseOrder
 
             ' The vendor is the first entity found for the order's PrimaryEntityID and is used
             ' later by the report header.
-            _Vendors.DBFind(True, FinancialEntityList.DBFindEnum.findByID, _PurchaseOrder.PrimaryEntityID)
+            _Vendors.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _PurchaseOrder.PrimaryEntityID)
             _Vendor = _Vendors.Item(0)
-            _InvDetails.DBFind(True, InventoryDetailList.DBFindEnum.findByTransactionID, _PurchaseOrder.TransactionID)
+            _InvDetails.DBFind(True, InventoryDetailList.DBFindEnum.ByTransactionID, _PurchaseOrder.TransactionID)
             ' Same ordering as the InvDetails setter, applied after the rows for this order are
             ' loaded.
             _InvDetails.ActivateFilter("", "ProductOrderCode ASC", DataViewRowState.CurrentRows)
@@ -818,10 +818,10 @@ Public Class rptINVPurchaseOrder
             ' blank.
             If _PurchaseOrder.InvoiceID > 0 Then lblInvoiceNo.Text = "# " & _PurchaseOrder.InvoiceID
             If POContactID = 0 Then
-                oContacts.DBFind(ContactList.DBFindEnum.findByPrimary, 0)
+                oContacts.DBFind(ContactList.DBFindEnum.ByEntityID, 0)
                 oContact = oContacts.FindPrimary
             Else
-                oContacts.DBFind(ContactList.DBFindEnum.findByContactID, POContactID)
+                oContacts.DBFind(ContactList.DBFindEnum.ByID, POContactID)
                 oContact = oContacts.Item(0)
             End If
 
@@ -838,7 +838,7 @@ Public Class rptINVPurchaseOrder
 
             Dim ODestinationContacts As New ContactList
 
-            ODestinationContacts.DBFind(ContactList.DBFindEnum.findByPrimary, _Vendor.EntityID)
+            ODestinationContacts.DBFind(ContactList.DBFindEnum.ByEntityID, _Vendor.EntityID)
             Dim oDestinationContact As Contact = ODestinationContacts.FindPrimary
 
             If oDestinationContact Is Nothing Then
@@ -853,7 +853,7 @@ Public Class rptINVPurchaseOrder
             If POContactID = 0 Then
                 lblSiteName.Text = Me.POCustomer.DisplayName
             Else
-                oContacts.DBFind(ContactList.DBFindEnum.findByContactID, POContactID)
+                oContacts.DBFind(ContactList.DBFindEnum.ByID, POContactID)
                 lblSiteName.Text = oContacts.Item(0).DisplayName
             End If
             txtSiteContact.Text = ""

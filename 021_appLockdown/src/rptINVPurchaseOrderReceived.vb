@@ -111,11 +111,11 @@ Public Class rptINVPurchaseOrderReceived
 
 			_PurchaseOrder = oPurchaseOrder
 
-			_Vendors.DBFind(True, FinancialEntityList.DBFindEnum.eFinancialEntityID, _PurchaseOrder.PrimaryEntityID)
+			_Vendors.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _PurchaseOrder.PrimaryEntityID)
 			' Assumes the vendor lookup returns at least one row; an empty result fails here.
 			_Vendor = _Vendors(0)
 
-			_InvDetails.DBFind(True, InventoryDetailList.DBFindEnum.eTransactionID, _PurchaseOrder.TransactionID)
+			_InvDetails.DBFind(True, InventoryDetailList.DBFindEnum.ByTransactionID, _PurchaseOrder.TransactionID)
 			_InvDetails.ActivateFilter("", "ProductOrderCode ASC", DataViewRowState.CurrentRows)
 			_InvDetailEnumerator = _InvDetails.GetLockedEnumerator()
 			If _InvDetails.Count > 0 Then
@@ -884,17 +884,17 @@ Public Class rptINVPurchaseOrderReceived
 				lblDate.Text = "As Of: " & Date.Now.ToShortDateString()
 
 				If vendorContact = 0 Then
-					oContacts.DBFind(ContactList.DBFindEnum.Primary_EntityID, 0)
+					oContacts.DBFind(ContactList.DBFindEnum.ByEntityID, 0)
 					oContact = oContacts.FindPrimary()
 				Else
-					oContacts.DBFind(ContactList.DBFindEnum.Contact, vendorContact)
+					oContacts.DBFind(ContactList.DBFindEnum.ByID, vendorContact)
 					oContact = oContacts(0)
 				End If
 
             lblVendorName.Text = _Vendor.DisplayName
 
             Dim oContactList As New ContactList()
-            oContactList.DBFind(ContactList.DBFindEnum.Primary_EntityID, _Vendor.EntityID)
+            oContactList.DBFind(ContactList.DBFindEnum.ByEntityID, _Vendor.EntityID)
 
             Dim oContactRep As Contact = oContactList.FindPrimary()
 

@@ -102,11 +102,11 @@ Public Class rptINVResDetailPreview
 			Dim oProduct As libLockdown.Product
 			Dim oPrice As ProductPrice
 			For Each oTransaction As Preorder In _Preorders
-				oProduct = _Products.Find(libLockdown.ProductList.FindEnum.ProductID, oTransaction.ProductID)
+				oProduct = _Products.Find(libLockdown.ProductList.FindEnum.ByProductID, oTransaction.ProductID)
 				If oProduct Is Nothing Then
 					oPrice = Nothing
 				Else
-					oPrice = GlobalSettings.GetCustomerPrices(oTransaction.CustomerSiteID).Find(libLockdown.ProductPriceList.FindEnum.ProductID, oProduct.ProductID)
+					oPrice = GlobalSettings.GetCustomerPrices(oTransaction.CustomerSiteID).Find(libLockdown.ProductPriceList.FindEnum.ByProductID, oProduct.ProductID)
 				End If
 
 				' Every preorder appends exactly one line to each column, even when the product or

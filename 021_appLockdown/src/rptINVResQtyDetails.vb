@@ -69,8 +69,8 @@ Public Class rptINVResQtyDetails
             _CustomerEntities.Clear()
 
             For Each Trans In _Invoices
-                _CustomerEntities.DBFind(False, CustomerEntityList.DBFindEnum.LngID, Trans.TransactionID)
-                _InventoryDetails.DBFind(False, InventoryDetailList.DBFindEnum.TransID, Trans.TransactionID)
+                _CustomerEntities.DBFind(False, CustomerEntityList.DBFindEnum.ByTransactionID, Trans.TransactionID)
+                _InventoryDetails.DBFind(False, InventoryDetailList.DBFindEnum.ByTransactionID, Trans.TransactionID)
                 NumDetails = _InventoryDetails.Count
             Next
 
@@ -87,7 +87,7 @@ Public Class rptINVResQtyDetails
 
             Dim Entity As CustomerEntity
             For Each InventoryDetail In _InventoryDetails
-                Entity = _CustomerEntities.Find(CustomerEntityList.FindEnum.LngID, InventoryDetail.CustomerEntityID)
+                Entity = _CustomerEntities.Find(CustomerEntityList.FindEnum.ByID, InventoryDetail.CustomerEntityID)
                 ' A line with no matching resident keeps these added columns unset and prints
                 ' without name, ID or housing.
                 If Entity IsNot Nothing Then

@@ -85,7 +85,7 @@ Public Class rptINVResReceipt55MM
         If _InvoiceDetail Is Nothing Then Exit Sub
 
         lblCode.Text = _InvoiceDetail.ProductOrderCode
-        Dim SelProduct As Product = GlobalSettings.AllProducts.Find(ProductList.FindEnum.ProductID, _InvoiceDetail.ProductID)
+        Dim SelProduct As Product = GlobalSettings.AllProducts.Find(ProductList.FindEnum.ByProductID, _InvoiceDetail.ProductID)
 
         'Description
         'If there is a Spanish description, print it too
@@ -99,7 +99,7 @@ Public Class rptINVResReceipt55MM
             ' The last credit invoice is cached, so consecutive lines with the same
             ' CreditInvoiceID hit the database once.
             If Not _CreditInvoice.InvoiceID = _InvoiceDetail.CreditInvoiceID Then
-                _CreditInvoiceList.DBFind(InvoiceList.DBFindEnum.InvoiceID, _InvoiceDetail.CreditInvoiceID)
+                _CreditInvoiceList.DBFind(InvoiceList.DBFindEnum.ByInvoiceID, _InvoiceDetail.CreditInvoiceID)
                 If _CreditInvoiceList.Count > 0 Then
                     _CreditInvoice = _CreditInvoiceList(0)
                 Else

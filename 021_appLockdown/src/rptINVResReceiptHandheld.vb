@@ -1169,7 +1169,7 @@ Public Class rptINVResReceiptHandheld
         If _Resident IsNot Nothing Then
             If _InvoiceDetail IsNot Nothing Then
                 lblCode.Text = _InvoiceDetail.ProductOrderCode
-                Dim prod As Product = Globals.GlobalSettings.AllProducts.Find(ProductList.FindEnum.LockdownProductID, _InvoiceDetail.ProductID)
+                Dim prod As Product = Globals.GlobalSettings.AllProducts.Find(ProductList.FindEnum.ByProductID, _InvoiceDetail.ProductID)
                 'Combine with Spanish description if one exists
                 If (prod.ShortDescriptionSpanish.Trim.Length > 0) And (prod.ShortDescriptionSpanish.Trim.ToUpper <> prod.ShortDescription.Trim.ToUpper) Then
                     txtProduct.Text = prod.ShortDescription.Trim + " (" + prod.ShortDescriptionSpanish.Trim + ")"
@@ -1182,7 +1182,7 @@ Public Class rptINVResReceiptHandheld
                     If _CreditInvoice.InvoiceID = _InvoiceDetail.CreditInvoiceID Then
                         'Already set.  No need to set again.
                     Else
-                        _CreditInvoiceList.DBFind(InvoiceList.DBFindEnum.FindByID, _InvoiceDetail.CreditInvoiceID)
+                        _CreditInvoiceList.DBFind(InvoiceList.DBFindEnum.ByInvoiceID, _InvoiceDetail.CreditInvoiceID)
                         If _CreditInvoiceList.Count > 0 Then
                             _CreditInvoice = _CreditInvoiceList(0)
                         Else
@@ -1371,7 +1371,7 @@ Public Class rptINVResReceiptHandheld
     Private Sub rptINVResidentReceipt_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         _iPageNumber = 0
         ' Loads every user once for the "Sale By" lookups in the group header.
-        _Users.DBFind(UserList.DBFindEnum.FindAll, 0)
+        _Users.DBFind(UserList.DBFindEnum.AllUsers, 0)
 
         CustomizeReport()
     End Sub

@@ -738,7 +738,7 @@ Public Class rptINVResidentDetails
 
         ' Credit lines are looked up in this list in Detail_Format, so it must be loaded before
         ' the first Detail.
-        _AllInvoices.DBFind(InvoiceList.DBFindEnum.Date, 0)
+        _AllInvoices.DBFind(InvoiceList.DBFindEnum.All, 0)
     End Sub
 
 
@@ -835,7 +835,7 @@ Public Class rptINVResidentDetails
             ' Every line appends exactly one line break to each column, so row n lines up across
             ' all five columns.
             For Each oDetail In _InvoiceDetails
-                oProduct = _Products.Find(ProductList.FindEnum.ProductID, oDetail.ProductID)
+                oProduct = _Products.Find(ProductList.FindEnum.ByProductID, oDetail.ProductID)
                 If oProduct Is Nothing Then
                     txtDescription.Text = txtDescription.Text & "UNKNOWN" & vbCrLf
                 Else

@@ -799,7 +799,7 @@ Public Class rptINVResidentHousing
             'Get the transaction collection
             tTransactions = New TransactionList
             ' Payment transactions applied to this invoice for this resident.
-            tTransactions.DBFind(True, TransactionList.DBFindEnum.dbfByOrderApplied, InvoiceID, _Resident.EntityID)
+            tTransactions.DBFind(True, TransactionList.DBFindEnum.BillByInvoiceIDAndEntityID, InvoiceID, _Resident.EntityID)
             If tTransactions.Count > 0 Then
                 'Get just the first transaction which should be the receipt/payment for this Invoice/Resident combo
                 slReceiptNumber = tTransactions(0).TransactionID

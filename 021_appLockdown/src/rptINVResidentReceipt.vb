@@ -780,7 +780,7 @@ Public Class rptINVResidentReceipt
                 End If
 
                 '>>> Product
-                Dim TempProduct As Product = GlobalSettings.AllProducts.Find(ProductList.FindEnum.ProductID, _InvoiceDetail.ProductID)
+                Dim TempProduct As Product = GlobalSettings.AllProducts.Find(ProductList.FindEnum.ByProductID, _InvoiceDetail.ProductID)
                 Me.txtProduct.Text = TempProduct.ShortDescription
 
                 If _InvoiceDetail.CreditInvoiceID > 0 Then

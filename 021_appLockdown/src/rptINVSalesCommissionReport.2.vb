@@ -22,7 +22,7 @@ Partial Public Class rptINVSalesCommissionReport
             ' A new list restarts the customer enumeration, and the details for every listed
             ' entity are loaded in one query.
             _CustomerEnumerator = _Customers.GetEnumerator
-            _CustomerDetails.DBFind(CustomerDetailList.DBFindEnum.FindByEntityIDList, _Customers.BuildEntityIDListString)
+            _CustomerDetails.DBFind(CustomerDetailList.DBFindEnum.ByEntityIDList, _Customers.BuildEntityIDListString)
         End Set
     End Property
 
@@ -109,7 +109,7 @@ Partial Public Class rptINVSalesCommissionReport
 
         ' _PriceList is left Nothing when the customer's price list ID matches no price list.
         Dim ColPriceLists As New PriceListList
-        ColPriceLists.DBFind(PriceListList.DBFindEnum.FindByPriceListID, _CustomerDetail.PriceListID)
+        ColPriceLists.DBFind(PriceListList.DBFindEnum.ByID, _CustomerDetail.PriceListID)
         If ColPriceLists.Count > 0 Then
             _PriceList = ColPriceLists.Item(0)
         Else
@@ -119,7 +119,7 @@ Partial Public Class rptINVSalesCommissionReport
         ' Prices are replaced, not added to, each time a customer is loaded.
         _CustomerProductPrices = Nothing
         _CustomerProductPrices = New ProductPriceList
-        _CustomerProductPrices.DBFind(ProductPriceList.DBFindEnum.FindByPriceListID, _CustomerDetail.PriceListID)
+        _CustomerProductPrices.DBFind(ProductPriceList.DBFindEnum.ByPriceListID, _CustomerDetail.PriceListID)
 
     End Sub
 
@@ -173,9 +173,9 @@ Partial Public Class rptINVSalesCommissionReport
         _CustomerInventoryDetailsNoCollect = New InventoryDetailList
 
         Dim ColTransNoCollect As New TransactionList
-        ColTransNoCollect.DBFind(False, TransactionList.DBFindEnum.FindByCustomerIDAndDateRangeNOVoidAndNOCollectGIFT, _Customer.EntityID, 0, StartDate, EndDate)
+        ColTransNoCollect.DBFind(False, TransactionList.DBFindEnum.CustomerInvoicesPostedByEntityIDNoCollect, _Customer.EntityID, 0, StartDate, EndDate)
         Dim ColTransCollect As New TransactionList
-        ColTransCollect.DBFind(False, TransactionList.DBFindEnum.FindByCustomerIDAndDateRangeNOVoidAndCollectGIFT, _Customer.EntityID, 0, StartDate, EndDate)
+        ColTransCollect.DBFind(False, TransactionList.DBFindEnum.CustomerInvoicesPostedByEntityIDOnlyCollect, _Customer.EntityID, 0, StartDate, EndDate)
 
         ' Count holds the list size before each transaction's lookup. If the lookup by transaction
         ' ID leaves it unchanged, the same ID is tried as an appointment ID. Example: 7 rows
@@ -183,8 +183,8 @@ Partial Public Class rptINVSalesCommissionReport
         Dim Count As Integer = 0
         For Each Trans As Transaction In ColTransNoCollect
             If Not Trans.IsVoided Then
-                _CustomerInventoryDetailsNoCollect.DBFind(False, InventoryDetailList.DBFindEnum.FindByTransactionID, Trans.TransactionID)
-                If _CustomerInventoryDetailsNoCollect.Count = Count Then _CustomerInventoryDetailsNoCollect.DBFind(False, InventoryDetailList.DBFindEnum.FindByAppointmentID, Trans.TransactionID)
+                _CustomerInventoryDetailsNoCollect.DBFind(False, InventoryDetailList.DBFindEnum.ByTransactionID, Trans.TransactionID)
+                If _CustomerInventoryDetailsNoCollect.Count = Count Then _CustomerInventoryDetailsNoCollect.DBFind(False, InventoryDetailList.DBFindEnum.ByTransactionID, Trans.TransactionID)
                 Count = _CustomerInventoryDetailsNoCollect.Count
             End If
         Next
@@ -193,8 +193,8 @@ Partial Public Class rptINVSalesCommissionReport
         Count = 0
         For Each Trans As Transaction In ColTransCollect
             If Not Trans.IsVoided Then
-                _CustomerInventoryDetailsCollect.DBFind(False, InventoryDetailList.DBFindEnum.FindByTransactionID, Trans.TransactionID)
-                If _CustomerInventoryDetailsCollect.Count = Count Then _CustomerInventoryDetailsCollect.DBFind(False, InventoryDetailList.DBFindEnum.FindByAppointmentID, Trans.TransactionID)
+                _CustomerInventoryDetailsCollect.DBFind(False, InventoryDetailList.DBFindEnum.ByTransactionID, Trans.TransactionID)
+                If _CustomerInventoryDetailsCollect.Count = Count Then _CustomerInventoryDetailsCollect.DBFind(False, InventoryDetailList.DBFindEnum.ByTransactionID, Trans.TransactionID)
                 Count = _CustomerInventoryDetailsCollect.Count
             End If
         Next
@@ -212,7 +212,7 @@ Partial Public Class rptINVSalesCommissionReport
 
             D.CustomerName = _Customer.Name
 
-            If Price Is Nothing Then Price = _CustomerProductPrices.Find(ProductPriceList.FindEnum.FindByProductID, ProductID)
+            If Price Is Nothing Then Price = _CustomerProductPrices.Find(ProductPriceList.FindEnum.ByProductID, ProductID)
 
             Dim totalsales As Long
             Dim ProductsSold As Long

@@ -76,9 +76,9 @@ Partial Public Class rptINVSalesTax
 				_PriceList = Nothing
 			End If
 
-			_CustPrices.DBFind(ProductPriceList.DBFindEnum.ByPriceList, _Customer.GetCustomerDetail.PriceListID)
+			_CustPrices.DBFind(ProductPriceList.DBFindEnum.ByPriceListID, _Customer.GetCustomerDetail.PriceListID)
 			'to calculate the sale price we need to account for the calculation method used in the price list.
-			If _PriceList IsNot Nothing AndAlso (_PriceList.MarkupMethod = PriceList.MarkupMethodEnum.MarkonAndTax Or _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.MarkupAndTax) Then
+			If _PriceList IsNot Nothing AndAlso (_PriceList.MarkupMethod = PriceList.MarkupMethodEnum.MarkonPercentageAndTax Or _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.MarkupPercentageAndTax) Then
 				Throw New NotImplementedException("Sales Tax Report does not currently support Markon + Tax or Markup + Tax pricing methods")
 			End If
 			' This is reached only when the pricing-method check did not throw.

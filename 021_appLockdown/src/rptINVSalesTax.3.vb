@@ -32,18 +32,18 @@ Partial Public Class rptINVSalesTax
         _NonCollectInventoryDetails.Clear()
         _CollectInventoryDetails.Clear()
         nLastInventoryDetailCount = 0
-        _NonCollectCustomerInvoices.DBFind(TransactionList.DBFindEnum._ByDateRangeResType, _Customer.EntityID, 0, StartDate, EndDate)
-        _CollectCustomerInvoices.DBFind(TransactionList.DBFindEnum._ByDateRangeWebResType, _Customer.EntityID, 0, StartDate, EndDate)
+        _NonCollectCustomerInvoices.DBFind(TransactionList.DBFindEnum.CustomerInvoicesPostedByEntityIDNoCollect, _Customer.EntityID, 0, StartDate, EndDate)
+        _CollectCustomerInvoices.DBFind(TransactionList.DBFindEnum.CustomerInvoicesPostedByEntityIDOnlyCollect, _Customer.EntityID, 0, StartDate, EndDate)
 
         Dim objTransaction As Transaction
         For Each objTransaction In _NonCollectCustomerInvoices
             If objTransaction.IsVoided = False Then
-                _NonCollectInventoryDetails.DBFind(False, InventoryDetailList.DBFindEnum._ByTransactionIDResType, objTransaction.TransactionID)
+                _NonCollectInventoryDetails.DBFind(False, InventoryDetailList.DBFindEnum.ResidentSaleDetailsByTransactionID, objTransaction.TransactionID)
                 ' DBFind with False is expected to add to the list rather than replace it. An
                 ' unchanged count therefore means the ResType lookup found no rows for this
                 ' transaction, and the plain by-transaction lookup is tried instead.
                 If _NonCollectInventoryDetails.Count = nLastInventoryDetailCount Then
-                    _NonCollectInventoryDetails.DBFind(False, InventoryDetailList.DBFindEnum._ByTransactionID, objTransaction.TransactionID)
+                    _NonCollectInventoryDetails.DBFind(False, InventoryDetailList.DBFindEnum.ByTransactionID, objTransaction.TransactionID)
                 End If
                 ' The running count becomes the baseline for the next transaction's check. It must
                 ' be taken after the fallback, or the next comparison would be wrong.
@@ -58,9 +58,9 @@ Partial Public Class rptINVSalesTax
 
         For Each objTransaction In _CollectCustomerInvoices
             If objTransaction.IsVoided = False Then
-                _CollectInventoryDetails.DBFind(False, InventoryDetailList.DBFindEnum._ByTransactionIDResType, objTransaction.TransactionID)
+                _CollectInventoryDetails.DBFind(False, InventoryDetailList.DBFindEnum.ResidentSaleDetailsByTransactionID, objTransaction.TransactionID)
                 If _CollectInventoryDetails.Count = nLastInventoryDetailCount Then
-                    _CollectInventoryDetails.DBFind(False, InventoryDetailList.DBFindEnum._ByTransactionID, objTransaction.TransactionID)
+                    _CollectInventoryDetails.DBFind(False, InventoryDetailList.DBFindEnum.ByTransactionID, objTransaction.TransactionID)
                 End If
                 nLastInventoryDetailCount = _CollectInventoryDetails.Count
             End If
@@ -169,7 +169,7 @@ Partial Public Class rptINVSalesTax
         Detail.Visible = True
 
         Dim objProductPrice As ProductPrice
-        objProductPrice = _CustPrices.Find(ProductPriceList.FindEnum._ByProduct, _Product.ProductID)
+        objProductPrice = _CustPrices.Find(ProductPriceList.FindEnum.ByProductID, _Product.ProductID)
         ' A product with no price for this customer stops the whole report. The user sees a
         ' message first, then the exception ends report generation.
         If objProductPrice Is Nothing Then
@@ -335,10 +335,10 @@ Partial Public Class rptINVSalesTax
         ' By De Morgan this is true exactly when the markup method is Advanced, Customer,
         ' Calculated or PriceListCalculatedPercent. These are the same four methods that get
         ' per-rate labels in the Select Case below, so the two lists must be kept in step.
-        Dim bRounding As Boolean = Not (_PriceList.MarkupMethod <> PriceList.MarkupMethodEnum._AdvancedMarkup _
-                                    And _PriceList.MarkupMethod <> PriceList.MarkupMethodEnum._CustomerMarkup _
-                                    And _PriceList.MarkupMethod <> PriceList.MarkupMethodEnum._CalculatedMarkup) _
-                                    Or _PriceList.MarkupMethod = PriceList.MarkupMethodEnum._PriceListCalculatedPercent
+        Dim bRounding As Boolean = Not (_PriceList.MarkupMethod <> PriceList.MarkupMethodEnum.MarkupPercentageAndTax _
+                                    And _PriceList.MarkupMethod <> PriceList.MarkupMethodEnum.MarkonPercentageAndTax _
+                                    And _PriceList.MarkupMethod <> PriceList.MarkupMethodEnum.CopySitePriceToAllAndTax) _
+                                    Or _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.SiteMarkonPercentageAndTaxAndResMarkupAndTax
 
 
         lblTTLTax1.Text = MoneyFormatShort(_TotalTax1Sales)
@@ -516,15 +516,15 @@ Partial Public Class rptINVSalesTax
             Throw New Exception("The customer site does not have a Price list assigned.")
         End If
         Select Case _PriceList.MarkupMethod
-            Case PriceList.MarkupMethodEnum._ListPriceMarkup
+            Case PriceList.MarkupMethodEnum.CopySitePriceToResidentAndWebAndTax
                 ' TaxRatePercentDefault is a fraction, so 0.07 displays as "7 %". For these two
                 ' methods only the first label is set; the other rate labels keep their designed
                 ' text.
                 lblSalesTaxLabel.Text = CStr(_PriceList.TaxRatePercentDefault * 100) & " %  Sales Tax:"
-            Case PriceList.MarkupMethodEnum._SalesPriceMarkup
+            Case PriceList.MarkupMethodEnum.CopySitePriceToResidentAndVendAndTax
                 lblSalesTaxLabel.Text = CStr(_PriceList.TaxRatePercentDefault * 100) & " %  Sales Tax:"
-            Case PriceList.MarkupMethodEnum._AdvancedMarkup, PriceList.MarkupMethodEnum._CustomerMarkup, _
-                 PriceList.MarkupMethodEnum._CalculatedMarkup, PriceList.MarkupMethodEnum._PriceListCalculatedPercent
+            Case PriceList.MarkupMethodEnum.MarkupPercentageAndTax, PriceList.MarkupMethodEnum.MarkonPercentageAndTax, _
+                 PriceList.MarkupMethodEnum.CopySitePriceToAllAndTax, PriceList.MarkupMethodEnum.SiteMarkonPercentageAndTaxAndResMarkupAndTax
                 'Sales Tax 1
                 If objCustomerDetail.TaxRate <> 0 Then
                     lblSalesTaxLabel.Text = CStr(objCustomerDetail.TaxRatePercent * 100) & " %  Sales Tax 1:"

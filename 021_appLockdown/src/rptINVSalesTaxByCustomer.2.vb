@@ -117,14 +117,14 @@ Partial Public Class rptINVSalesTaxByCustomer
                 If iPriceListID <> 0 Then
                     ' The price list is loaded from the database before Find can return it from
                     ' the list.
-                    _PriceLists.DBFind(False, libLockdown.PriceListList.DBFindEnum.ePriceListID, iPriceListID, False)
-                    _PriceList = _PriceLists.Find(PriceListList.FindEnum.ePriceListID, iPriceListID)
+                    _PriceLists.DBFind(False, libLockdown.PriceListList.DBFindEnum.ByID, iPriceListID, False)
+                    _PriceList = _PriceLists.Find(PriceListList.FindEnum.ByID, iPriceListID)
                     ' Throws partway through the list, after _Customers has already been replaced
                     ' and before the enumerator is rebuilt.
-                    If _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.eMarkonTaxPricing Or _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.eMarkupTaxPricing Then
+                    If _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.MarkonPercentageAndTax Or _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.MarkupPercentageAndTax Then
                         Throw New System.NotImplementedException("Sales Tax Report does not currently support Markon + Tax or Markup + Tax pricing methods")
                     End If
-                    _CustPrices.DBFind(False, ProductPriceList.DBFindEnum.ePriceListID, iPriceListID)
+                    _CustPrices.DBFind(False, ProductPriceList.DBFindEnum.ByPriceListID, iPriceListID)
                     ' Only the first price list seen for a customer ID is kept, so a repeated
                     ' customer does not raise a duplicate-key error.
                     If Not _CustomerPricesHash.ContainsKey(_Customer.EntityID) Then

@@ -183,20 +183,20 @@ Partial Public Class rptINVSalesTaxByCustomer
             ' transactions give "TransactionID IN (-1)".
             Call _NonCollectInventoryDetails.GetResidentTotals( _
                 "ProductID = " & oProduct.ProductID & " AND Type = 5" & " AND TransactionID IN (-1" & _NonCollectTableOfTransactions.Item(_Customer.EntityID) & ")", _
-                NonCollectSalesExempt, 0, NonCollectSalesBasePrice, NonCollectSalesTaxable, True, NonCollectSalesTax1, NonCollectSalesTax2, NonCollectSalesTax3, NonCollectSalesTax4, , , False, True, _
+                NonCollectSalesExempt, 0, NonCollectSalesBasePrice, NonCollectSalesTaxable, True, NonCollectSalesTax1, NonCollectSalesTax2, NonCollectSalesTax3, NonCollectSalesTax4, 0, 0, False, True, _
                 NonCollectSalesExemptAmount, NonCollectSalesTaxExemptAmount)
 
             Call _CollectInventoryDetails.GetResidentTotals("ProductID = " & oProduct.ProductID & " AND Type = 5" & " AND TransactionID IN (-1" & _CollectTableOfTransactions.Item(_Customer.EntityID) & ")", _
                  CollectSalesExempt, 0, CollectSalesBasePrice, CollectSalesTaxable, True, CollectSalesTax1, CollectSalesTax2, CollectSalesTax3, CollectSalesTax4, _
-                 , , False, True, CollectSalesExemptAmount, CollectSalesTaxExemptAmount)
+                 0, 0, False, True, CollectSalesExemptAmount, CollectSalesTaxExemptAmount)
 
             Call _NonCollectInventoryDetails.GetWholesaleTotals("ProductID = " & oProduct.ProductID & " AND Type = 4" & " AND TransactionID IN (-1" & _
-                _NonCollectTableOfTransactions.Item(_Customer.EntityID) & ")", NonCollectWholesaleTaxable, , , _
-                NonCollectWholesaleExempt, True, , , False)
+                _NonCollectTableOfTransactions.Item(_Customer.EntityID) & ")", NonCollectWholesaleTaxable, 0, 0, _
+                NonCollectWholesaleExempt, True, 0, 0, False)
 
             Call _CollectInventoryDetails.GetWholesaleTotals("ProductID = " & oProduct.ProductID & " AND Type = 5" & " AND TransactionID IN (-1" & _
-                _CollectTableOfTransactions.Item(_Customer.EntityID) & ")", CollectWholesaleTaxable, , , _
-                CollectWholesaleExempt, True, , , False)
+                _CollectTableOfTransactions.Item(_Customer.EntityID) & ")", CollectWholesaleTaxable, 0, 0, _
+                CollectWholesaleExempt, True, 0, 0, False)
 
             ' A customer with no entry in _CustomerPricesHash gives Nothing here, which converts
             ' to 0 and is used as the price list ID.
@@ -550,7 +550,7 @@ Partial Public Class rptINVSalesTaxByCustomer
             ' Only these four markup methods take the adjustment branch. For any other method, the
             ' tax totals come straight from the items, and the taxable adjustment columns carry
             ' the summed item totals.
-            If _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.Custom Or _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.CategoryMarkup Or _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.ABCClass Or _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.MultiTierQuantity Then
+            If _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.MarkupPercentageAndTax Or _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.MarkonPercentageAndTax Or _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.CopySitePriceToAllAndTax Or _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.SiteMarkonPercentageAndTaxAndResMarkupAndTax Then
                 bTaxableAdjustments = True
             End If
 

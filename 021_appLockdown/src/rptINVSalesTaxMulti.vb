@@ -155,17 +155,17 @@ Public Class rptINVSalesTaxMulti
                 ' A price list ID of 0 means the customer has no list. Such customers are
                 ' collected for the warning and filtered out afterwards.
                 If CustomerPriceListID <> 0 Then
-                    _PriceLists.DBFind(False, libLockdown.PriceListList.DBFindEnum.dbfPriceListID, CustomerPriceListID, False)
-                    _PriceList = _PriceLists.Find(libLockdown.PriceListList.FindEnum.eFindPriceList, CustomerPriceListID)
+                    _PriceLists.DBFind(False, libLockdown.PriceListList.DBFindEnum.ByID, CustomerPriceListID, False)
+                    _PriceList = _PriceLists.Find(libLockdown.PriceListList.FindEnum.ByID, CustomerPriceListID)
                     ' Setting Customers stops with NotImplementedException at the first site whose
                     ' list uses these methods. Customers after it are not processed and the filter
                     ' is not applied.
-                    If _PriceList.MarkupMethod = libLockdown.PriceList.MarkupMethodEnum.eLevelWithTax _
-                    Or _PriceList.MarkupMethod = libLockdown.PriceList.MarkupMethodEnum.eMargin2WithTax _
+                    If _PriceList.MarkupMethod = libLockdown.PriceList.MarkupMethodEnum.MarkonPercentageAndTax _
+                    Or _PriceList.MarkupMethod = libLockdown.PriceList.MarkupMethodEnum.MarkupPercentageAndTax _
                       Then
                         Throw New NotImplementedException("Sales Tax Report does not currently support Markon + Tax or Markup + Tax pricing methods")
                     End If
-                    _CustPrices.DBFind(False, libLockdown.ProductPriceList.DBFindEnum.dbfProductPriceListID, CustomerPriceListID) ' Gets all the customer prices for the specified PriceListID
+                    _CustPrices.DBFind(False, libLockdown.ProductPriceList.DBFindEnum.ByPriceListID, CustomerPriceListID) ' Gets all the customer prices for the specified PriceListID
                     ' Check if Customer ID is already added to the _CustomerPricesHash
                     If Not _CustomerPricesHash.ContainsKey(_Customer.EntityID) Then
                         _CustomerPricesHash.Add(_Customer.EntityID, _PriceList.PriceListID)
@@ -1342,8 +1342,8 @@ Public Class rptINVSalesTaxMulti
         ' customer has been queried.
         For Each _Customer In _Customers
             ' Finds existing invoices based on the customerid selected in the condition drop down
-            _CustomerCollectInvoices.DBFind(False, TransactionList.DBFindEnum.dbfEntityID, _Customer.EntityID, 0, Me.StartDate, Me.EndDate)
-            _CustomerNonCollectInvoices.DBFind(False, TransactionList.DBFindEnum.dbfNonCollectEntityID, _Customer.EntityID, 0, Me.StartDate, Me.EndDate)
+            _CustomerCollectInvoices.DBFind(False, TransactionList.DBFindEnum.CustomerInvoicesPostedByEntityIDOnlyCollect, _Customer.EntityID, 0, Me.StartDate, Me.EndDate)
+            _CustomerNonCollectInvoices.DBFind(False, TransactionList.DBFindEnum.CustomerInvoicesPostedByEntityIDNoCollect, _Customer.EntityID, 0, Me.StartDate, Me.EndDate)
         Next
          ' This For Each loop builds a database of Linked Inventory Details by the Customer ID, which is later used to total
          '   up the AmountTaxedSeparately fields and CustomerDetail fields to generate the total collected tax fields.
@@ -1356,12 +1356,12 @@ Public Class rptINVSalesTaxMulti
               '    which is part of the parent record. This allows the criteria statement to link transactions while avoiding double counting them
                 _CollectInventoryDetails.DBFind( _
                      False, _
-                     InventoryDetailList.DBFindEnum.dbfLinkedPOSTransactionID, _
+                     InventoryDetailList.DBFindEnum.ResidentSaleDetailsByTransactionID, _
                      _Invoice.TransactionID)
                 ' Relies on DBFind appending to the list. If the linked lookup added no rows, the
                 ' parent lookup is tried for the same invoice.
                 If _CollectInventoryDetails.Count = previousCount Then
-                    _CollectInventoryDetails.DBFind(False, InventoryDetailList.DBFindEnum.dbfParentPOSTransactionID, _
+                    _CollectInventoryDetails.DBFind(False, InventoryDetailList.DBFindEnum.ByTransactionID, _
                      _Invoice.TransactionID)
                 End If
                 BuildTransactionHash(_Invoice.PrimaryEntityID, _Invoice.TransactionID, _CollectTableOfTransactions)
@@ -1380,12 +1380,12 @@ Public Class rptINVSalesTaxMulti
               '    which is part of the parent record. This allows the criteria statement to link transactions while avoiding double counting them
               _NonCollectInventoryDetails.DBFind( _
                   False, _
-                  InventoryDetailList.DBFindEnum.dbfLinkedPOSTransactionID, _
+                  InventoryDetailList.DBFindEnum.ResidentSaleDetailsByTransactionID, _
                   _Invoice.TransactionID)
               If _NonCollectInventoryDetails.Count = previousCount Then
                   _NonCollectInventoryDetails.DBFind( _
                    False, _
-                   InventoryDetailList.DBFindEnum.dbfParentPOSTransactionID, _
+                   InventoryDetailList.DBFindEnum.ByTransactionID, _
                    _Invoice.TransactionID)
               End If
               BuildTransactionHash(_Invoice.PrimaryEntityID, _Invoice.TransactionID, _NonCollectTableOfTransactions)
@@ -1554,9 +1554,9 @@ Public Class rptINVSalesTaxMulti
                 ' A customer missing from the hash yields Nothing, which converts to 0. The price
                 ' lookup below then finds no price and the report stops.
                 PriceListID = _CustomerPricesHash(_Customer.EntityID)
-                _PriceList = _PriceLists.Find(libLockdown.PriceListList.FindEnum.eFindPriceList, PriceListID)
+                _PriceList = _PriceLists.Find(libLockdown.PriceListList.FindEnum.ByID, PriceListID)
 
-         CustomerPrice = _CustPrices.Find(libLockdown.ProductPriceList.FindEnum.eFindProductPrice, _Product.ProductID, PriceListID)
+         CustomerPrice = _CustPrices.Find(libLockdown.ProductPriceList.FindEnum.ByProductIDAndPriceList, _Product.ProductID, PriceListID)
           ' Every product with sales must have a price in the customer's price list. Otherwise the
           ' user sees a message and formatting is aborted with an exception.
           If CustomerPrice Is Nothing Then
@@ -1855,7 +1855,7 @@ Public Class rptINVSalesTaxMulti
       For Each PriceListCustomer As libLockdown.FinancialEntity In _Customers
         CustomerDetail = PriceListCustomer.GetCustomerDetail
         CustomerPriceListID = _CustomerPricesHash(PriceListCustomer.EntityID)
-        _PriceList = _PriceLists.Find(libLockdown.PriceListList.FindEnum.eFindPriceList, CustomerPriceListID)
+        _PriceList = _PriceLists.Find(libLockdown.PriceListList.FindEnum.ByID, CustomerPriceListID)
 
         Dim NonCollectTax1 As Integer = 0
         Dim NonCollectTax2 As Integer = 0
@@ -1888,12 +1888,12 @@ Public Class rptINVSalesTaxMulti
         Dim UseTaxableSales As Boolean = False
         ' For these markup methods the footer rebuilds taxable sales and tax from the TaxInfo
         ' groups. For all other methods it uses the per-line totals from GetTotals.
-        If _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.eCostPlus _
-        OrElse _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.eMargin4WithTax _
-        OrElse _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.eMarkupFactor _
+        If _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.CopySitePriceToAllAndTax _
+        OrElse _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.SiteMarkonPercentageAndTaxAndResMarkupAndTax _
+        OrElse _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.CopySitePriceToResidentAndWebAndTaxAndVendAndTax _
         Then
             UseTaxableSales = True
-        ElseIf _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.eTaxExempt Then
+        ElseIf _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.CopySitePriceToResidentAndVendAndTax Then
             UseTaxableSales = True
         End If
 

@@ -110,7 +110,7 @@ Partial Public Class rptINVSingleItemPrice
 			If oList Is Nothing Then oList = _Customer.GetBulkPricelist
 			If Not oList Is Nothing Then
 				' Reloads the prices for each customer's list on every row.
-				_Prices.DBFind(ProductPriceList.DBFindEnum.ByPriceListIDOnly, oList.PriceListID)
+				_Prices.DBFind(ProductPriceList.DBFindEnum.ByPriceListID, oList.PriceListID)
 				Dim oPrice As ProductPrice = _Prices.Find(ProductPriceList.FindEnum.ByProductID, _ProductID)
 				If Not oPrice Is Nothing Then
 					If oPrice.IsActive Then

@@ -22,7 +22,7 @@ Partial Public Class rptINVStockLocations
             For Each oInventory As FinancialEntity In _Inventories
                 ' Loads the stock-location rows of each chosen inventory, which FetchData matches
                 ' by product.
-                _InvProducts.DBFind(True, InventoryProductList.DBFindEnum.EntityID, oInventory.EntityID)
+                _InvProducts.DBFind(True, InventoryProductList.DBFindEnum.ByInventoryID, oInventory.EntityID)
             Next
         End Set
     End Property
@@ -113,7 +113,7 @@ Partial Public Class rptINVStockLocations
         If _ProductEnumerator.MoveNext Then
             eArgs.EOF = False
             _Product = _ProductEnumerator.Current
-            _InvProduct = _InvProducts.Find(InventoryProductList.FindEnum.ProductID, _Product.ProductID)
+            _InvProduct = _InvProducts.Find(InventoryProductList.FindEnum.ByProductID, _Product.ProductID)
         Else
             eArgs.EOF = True
             _Product = Nothing

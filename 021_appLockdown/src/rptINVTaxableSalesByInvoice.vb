@@ -87,7 +87,7 @@ Public Class rptINVTaxableSalesByInvoice
             If Customer IsNot Nothing Then
                 lblCustomer.Text = Customer.DisplayName
                 Dim CustomerDetail As CustomerDetail = _CustomerDetails.Find(Customer.EntityID)
-                Dim PriceList As PriceList = _PriceLists.Find(PriceListList.FindEnum.ID, CustomerDetail.PriceListID)
+                Dim PriceList As PriceList = _PriceLists.Find(PriceListList.FindEnum.ByID, CustomerDetail.PriceListID)
                 Dim iTotalGrossSales As Integer = 0, dTaxableSales As Double = 0, iTaxExemptSales As Integer = 0
 
                 _InventoryDetails.DeactivateFilter()
@@ -102,7 +102,7 @@ Public Class rptINVTaxableSalesByInvoice
                 End If
 
                 For Each InventoryDetail As InventoryDetail In _InventoryDetails
-                    If InventoryDetail.Type = InventoryDetail.InventoryDetailType.Sale Then
+                    If InventoryDetail.Type = InventoryDetail.InventoryDetailType.InventorySale Then
                         iTotalGrossSales += InventoryDetail.ResidentTotalAmount
                         Try
                             ' A taxable price list goes by the tax actually charged on the line:
@@ -121,7 +121,7 @@ Public Class rptINVTaxableSalesByInvoice
                                 ' passed on. A product with no tax flag adds nothing here, so
                                 ' iTaxableAmount stays 0.
                                 Dim iTaxableAmount As Double = 0
-                                Dim PriceListProduct As ProductPrice = _ProductPrices.Find(ProductPriceList.FindEnum.ProductID_PriceListID,
+                                Dim PriceListProduct As ProductPrice = _ProductPrices.Find(ProductPriceList.FindEnum.ByProductIDAndPriceList,
                                                                                        InventoryDetail.ProductID, PriceList.PriceListID)
                                 ' Collect invoices use the Web tax flags and GetBasePriceWeb
                                 ' instead of IsTaxable and GetBasePrice.
@@ -251,12 +251,12 @@ Public Class rptINVTaxableSalesByInvoice
     ''' details, then price lists, then product prices. Keep this order.
     ''' </summary>
     Private Sub rptINVTaxableSalesByInvoice_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
-        _Customers.DBFind(True, FinancialEntityList.DBFindEnum.Customers, _Invoices.BuildPrimaryEntityIDList)
-        _InventoryDetails.DBFind(True, InventoryDetailList.DBFindEnum.FromTransactionIDList, _Invoices.BuildTransactionIDList)
+        _Customers.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, _Invoices.BuildPrimaryEntityIDList)
+        _InventoryDetails.DBFind(True, InventoryDetailList.DBFindEnum.InventorySaleDetailsByTransactionIDInList, _Invoices.BuildTransactionIDList)
         ' Both loads fill the same list that Detail_Format filters per invoice.
-        _InventoryDetails.DBFind(False, InventoryDetailList.DBFindEnum.FromTransactionIDList2, _Invoices.BuildTransactionIDList)
-        _CustomerDetails.DBFind(CustomerDetailList.DBFindEnum.FromEntityIDList, _Customers.BuildEntityIDListString)
-        _PriceLists.DBFind(PriceListList.DBFindEnum.FromCustomerDetailsList, _CustomerDetails.BuildList(CustomerDetailList.BuildListEnum.PriceListIDList))
-        _ProductPrices.DBFind(ProductPriceList.DBFindEnum.FromPriceListList, _PriceLists.BuildList(PriceListList.BuildListEnum.PriceListIDList))
+        _InventoryDetails.DBFind(False, InventoryDetailList.DBFindEnum.ResidentSaleDetailsByTransactionIDList, _Invoices.BuildTransactionIDList)
+        _CustomerDetails.DBFind(CustomerDetailList.DBFindEnum.ByEntityIDList, _Customers.BuildEntityIDListString)
+        _PriceLists.DBFind(PriceListList.DBFindEnum.ByIDList, _CustomerDetails.BuildList(CustomerDetailList.BuildListEnum.PriceListID))
+        _ProductPrices.DBFind(ProductPriceList.DBFindEnum.ByPriceListIDList, _PriceLists.BuildList(PriceListList.BuildListEnum.PriceListID))
     End Sub
 End Class

@@ -14,7 +14,7 @@ Public Class rptINVTransExtra
     ''' Running sum of DisplayAdjustQty over every fetched row, hidden rows included.
     ''' </summary>
     Private _TotalAmount As Int64
-    Private _AccountType As AccountList.AccountType = AccountList.AccountType._OnHandAccount
+    Private _AccountType As AccountList.AccountType = AccountList.AccountType.INVENTORY_QTY_ONHAND
     Private Accounts As New AccountList
     Private _InventoryLocations As FinancialEntityList
 
@@ -107,9 +107,9 @@ Public Class rptINVTransExtra
         Set(ByVal Value As TransactionList)
             _Transactions = Value
             _TransactionEnumerator = CType(_Transactions.GetEnumerator, TransactionList.TransactionsEnumerator)
-            _CustomersVendors.DBFind(True, FinancialEntityList.DBFindEnum.FindAllGroup, FinancialEntity.EntityGroupEnum.Customer)
-            _CustomersVendors.DBFind(False, FinancialEntityList.DBFindEnum.FindAllGroup, FinancialEntity.EntityGroupEnum.Vendor)
-            _Users.DBFind(UserList.DBFindEnum.FindAllType, 0)
+            _CustomersVendors.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Customer)
+            _CustomersVendors.DBFind(False, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Vendor)
+            _Users.DBFind(UserList.DBFindEnum.AllUsers, 0)
         End Set
     End Property
     Public Property AccountType() As AccountList.AccountType
@@ -843,23 +843,23 @@ Public Class rptINVTransExtra
         ' Average cost, sales and value balances have no Available figure, so that column and its
         ' header are hidden for them.
         Select Case _AccountType
-            Case AccountList.AccountType._AverageCostAccount
+            Case AccountList.AccountType.INVENTORY_AVERAGE_COST
                 lblBalanceHdr.Text = "Avg Cost"
                 lblAvailableHdr.Visible = False
                 lblAvailable.Visible = False
 
-            Case AccountList.AccountType._SalesAccount
+            Case AccountList.AccountType.INCOME_CUSTOMERSITE_SALES
                 lblBalanceHdr.Text = "Sales"
                 lblAvailableHdr.Visible = False
                 lblAvailable.Visible = False
 
-            Case AccountList.AccountType._OnHandAccount
+            Case AccountList.AccountType.INVENTORY_QTY_ONHAND
                 lblBalanceHdr.Text = "OnHand"
 
-            Case AccountList.AccountType._OnOrderAccount
+            Case AccountList.AccountType.INVENTORY_QTY_ONORDER
                 lblBalanceHdr.Text = "OnOrder"
 
-            Case AccountList.AccountType._InventoryContractAccount
+            Case AccountList.AccountType.ASSET_INVENTORY
                 lblBalanceHdr.Text = "Value"
                 lblAvailableHdr.Visible = False
                 lblAvailable.Visible = False
@@ -919,19 +919,19 @@ Public Class rptINVTransExtra
             Select Case _AccountType
                 ' Shows the highest average cost among all locations on the transaction date; for
                 ' example, 12.50 and 13.10 show 13.10.
-                Case AccountList.AccountType._AverageCostAccount
+                Case AccountList.AccountType.INVENTORY_AVERAGE_COST
                     decAverageCostLargest = 0
                     For Each Inventory In _InventoryLocations
                         decAverageCost = MoneyFormatExtended(_Product.GetAverageCost(Accounts, Inventory, _Transaction.DatePosted))
                         If decAverageCost > decAverageCostLargest Then decAverageCostLargest = decAverageCost
                     Next
                     lblBalance.Text = decAverageCostLargest
-                Case AccountList.AccountType._OnHandAccount
+                Case AccountList.AccountType.INVENTORY_QTY_ONHAND
                     lblBalance.Text = BalanceAfter(_Transaction.InventoryID, _Transaction, _AccountType)
 
                     ' The Available column shows the in-transit balance after this transaction.
-                    lblAvailable.Text = BalanceAfter(_Transaction.InventoryID, _Transaction, AccountList.AccountType._InTransitAccount)
-                Case AccountList.AccountType._InventoryContractAccount
+                    lblAvailable.Text = BalanceAfter(_Transaction.InventoryID, _Transaction, AccountList.AccountType.INVENTORY_QTY_BACKORDER)
+                Case AccountList.AccountType.ASSET_INVENTORY
                     lblBalance.Text = MoneyFormat(BalanceAfter(_Transaction.InventoryID, _Transaction, _AccountType))
             End Select
             ' For these increase and bill types, the Type column shows the type of the parent
@@ -944,7 +944,7 @@ Public Class rptINVTransExtra
                 Or _Transaction.Type = Transaction.TransactionType.ProductAdjustmentBackorderIncreaseCredit _
                 Or _Transaction.Type = Transaction.TransactionType.ArchiveInventoryAdjustmentBackorderIncrease _
                 Or _Transaction.Type = Transaction.TransactionType.ArchiveInventoryAdjustmentBackorderIncreaseCredit Then
-                _tempTransactions.DBFind(True, TransactionList.DBFindEnum.FindByParentTransaction, _Transaction.ParentTransactionID)
+                _tempTransactions.DBFind(True, TransactionList.DBFindEnum.TransactionByID, _Transaction.ParentTransactionID)
                 If _tempTransactions.Count > 0 Then
                     Dim ParentTransaction As Transaction
                     ParentTransaction = _tempTransactions.Item(0)

@@ -10,7 +10,7 @@ Public Class rptINVTransExtraLastCost
     Private _CustomersVendors As New FinancialEntityList
     Private _Users As New UserList
     Private _TotalAmount As Long
-    Private _AccountType As AccountList.AccountType = AccountList.AccountType.OnHand
+    Private _AccountType As AccountList.AccountType = AccountList.AccountType.INVENTORY_QTY_ONHAND
     Private _iPageNumber As Long = 0
     Private _sTitle As String = ""
     Private _sSubTitle As String = ""
@@ -42,9 +42,9 @@ Public Class rptINVTransExtraLastCost
             _TransactionEnumerator = _Transactions.GetEnumerator
             ' Customers and sales reps are looked up into this one list so Detail_Format can
             ' resolve PrimaryEntityID against either group.
-            _CustomersVendors.DBFind(True, FinancialEntityList.DBFindEnum.FindByEntityType, FinancialEntity.EntityGroupEnum.Customer)
-            _CustomersVendors.DBFind(False, FinancialEntityList.DBFindEnum.FindByEntityType, FinancialEntity.EntityGroupEnum.SalesRep)
-            _Users.DBFind(UserList.DBFindEnum.ShowInactiveUsers, 0)  'so we can find inactive users that have permanently set their status to inactive
+            _CustomersVendors.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Customer)
+            _CustomersVendors.DBFind(False, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Vendor)
+            _Users.DBFind(UserList.DBFindEnum.AllUsers, 0)  'so we can find inactive users that have permanently set their status to inactive
         End Set
     End Property
     Public Property AccountType As AccountList.AccountType
@@ -123,19 +123,19 @@ Public Class rptINVTransExtraLastCost
 
         ' The Available column is hidden for AverageCost, Sales and InventoryAsset.
         Select Case Me._AccountType
-            Case AccountList.AccountType.AverageCost
+            Case AccountList.AccountType.INVENTORY_AVERAGE_COST
                 lblBalanceHdr.Text = "Avg Cost"
                 Me.lblAvailableHdr.Visible = False
                 Me.lblAvailable.Visible = False
-            Case AccountList.AccountType.Sales
+            Case AccountList.AccountType.INCOME_CUSTOMERSITE_SALES
                 lblBalanceHdr.Text = "Sales"
                 Me.lblAvailableHdr.Visible = False
                 Me.lblAvailable.Visible = False
-            Case AccountList.AccountType.OnHand
+            Case AccountList.AccountType.INVENTORY_QTY_ONHAND
                 lblBalanceHdr.Text = "OnHand"
-            Case AccountList.AccountType.OnOrder
+            Case AccountList.AccountType.INVENTORY_QTY_ONORDER
                 lblBalanceHdr.Text = "OnOrder"
-            Case AccountList.AccountType.InventoryAsset
+            Case AccountList.AccountType.ASSET_INVENTORY
                 lblBalanceHdr.Text = "Value"
                 Me.lblAvailableHdr.Visible = False
                 Me.lblAvailable.Visible = False
@@ -171,9 +171,9 @@ Public Class rptINVTransExtraLastCost
 
             Dim dBalanceBefore As Integer
             Select Case Me._AccountType
-                Case AccountList.AccountType.InventoryAsset
-                    dBalanceBefore = CInt(BalanceAfter(_Transaction.InventoryID, _Transaction, AccountList.AccountType.OnHand))
-                    Dim x As Integer = CInt(BalanceAfter(_Transaction.InventoryID, _Transaction, AccountList.AccountType.UndepositedFunds))
+                Case AccountList.AccountType.ASSET_INVENTORY
+                    dBalanceBefore = CInt(BalanceAfter(_Transaction.InventoryID, _Transaction, AccountList.AccountType.INVENTORY_QTY_ONHAND))
+                    Dim x As Integer = CInt(BalanceAfter(_Transaction.InventoryID, _Transaction, AccountList.AccountType.INVENTORY_QTY_BACKORDER))
                     dBalanceBefore -= x
             End Select
 
@@ -186,7 +186,7 @@ Public Class rptINVTransExtraLastCost
 
                 ' These types take their label from the first transaction sharing the same
                 ' ParentTransactionID.
-                _tempTransactions.DBFind(True, TransactionList.DBFindEnum.ParentTransactionID, _Transaction.ParentTransactionID)
+                _tempTransactions.DBFind(True, TransactionList.DBFindEnum.TransactionByID, _Transaction.ParentTransactionID)
                 Dim oTrans As Transaction = _tempTransactions(0)
                 lblType.Text = oTrans.DisplayType
             Else

@@ -27,7 +27,7 @@ Public Class rptINVVendorPriceCompare
             _Inventory = value
             ' Inventory must not be Nothing. Its products are loaded here for the lookup in
             ' FetchData.
-            _InvProducts.DBFind(True, libLockdown.InventoryProductList.DBFindEnum.InventoryID, _Inventory.EntityID)
+            _InvProducts.DBFind(True, libLockdown.InventoryProductList.DBFindEnum.ByInventoryID, _Inventory.EntityID)
         End Set
     End Property
 
@@ -58,7 +58,7 @@ Public Class rptINVVendorPriceCompare
             Else
                 ' The vendor lists and headers are filled when the property is set, so the vendors
                 ' must be assigned before the report runs.
-                _Vendor1Products.DBFind(libLockdown.VendorProductList.DBFindEnum.VendorID, _Vendor1.EntityID)
+                _Vendor1Products.DBFind(libLockdown.VendorProductList.DBFindEnum.ByEntityIDAll, _Vendor1.EntityID)
                 lblVendor1Header.Text = _Vendor1.DisplayName
             End If
         End Set
@@ -77,7 +77,7 @@ Public Class rptINVVendorPriceCompare
                 lblVendor2Header.Visible = False
                 lblVendor2Price.Visible = False
             Else
-                _Vendor2Products.DBFind(libLockdown.VendorProductList.DBFindEnum.VendorID, _Vendor2.EntityID)
+                _Vendor2Products.DBFind(libLockdown.VendorProductList.DBFindEnum.ByEntityIDAll, _Vendor2.EntityID)
                 lblVendor2Header.Text = _Vendor2.DisplayName
                 _ShowTwoVendors = True
                 lblVendor2Header.Visible = True
@@ -98,7 +98,7 @@ Public Class rptINVVendorPriceCompare
                 lblVendor3Header.Visible = False
                 lblVendor3Price.Visible = False
             Else
-                _Vendor3Products.DBFind(libLockdown.VendorProductList.DBFindEnum.VendorID, _Vendor3.EntityID)
+                _Vendor3Products.DBFind(libLockdown.VendorProductList.DBFindEnum.ByEntityIDAll, _Vendor3.EntityID)
                 _ShowThreeVendors = True
                 lblVendor3Header.Visible = True
                 lblVendor3Price.Visible = True
@@ -304,7 +304,7 @@ Public Class rptINVVendorPriceCompare
             _Product = _ProductEnumerator.Current()
 
             ' This returns Nothing when the product is not stocked in this inventory.
-            _InvProduct = _InvProducts.Find(libLockdown.InventoryProductList.FindEnum.ProductID, _Product.ProductID)
+            _InvProduct = _InvProducts.Find(libLockdown.InventoryProductList.FindEnum.ByProductID, _Product.ProductID)
         Else
             eArgs.EOF = True
             _Product = Nothing

@@ -28,7 +28,7 @@ Public Class rptINVVendorProductSales
     Public Property Inventory As FinancialEntity
         Set(value As FinancialEntity)
             Me._Inventory = value
-            _InvProducts.DBFind(True, InventoryProductList.DBFindEnum.InventoryForEntity, _Inventory.EntityID)
+            _InvProducts.DBFind(True, InventoryProductList.DBFindEnum.ByInventoryID, _Inventory.EntityID)
         End Set
         Get
             Return _Inventory
@@ -70,15 +70,15 @@ Public Class rptINVVendorProductSales
         Set(NewProducts As ProductList)
             _Products = NewProducts
             _ProductEnumerator = _Products.GetEnumerator
-            _Vendors.DBFind(True, FinancialEntityList.DBFindEnum.FinancialEntityForGroup, FinancialEntity.EntityGroupEnum.Vendor)
+            _Vendors.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Vendor)
             Dim VendorProducts As VendorProductList
             _VendorProducts.Clear()
             For Each Vendor As FinancialEntity In _Vendors
                 VendorProducts = New VendorProductList
                 If ShowInactiveVendorProducts Then
-                    VendorProducts.DBFind(VendorProductList.DBFindEnum.FindAllVendorProductsByEntityID, Vendor.EntityID)
+                    VendorProducts.DBFind(VendorProductList.DBFindEnum.ByEntityIDAll, Vendor.EntityID)
                 Else
-                    VendorProducts.DBFind(VendorProductList.DBFindEnum.FindActiveVendorProductsByEntityID, Vendor.EntityID)
+                    VendorProducts.DBFind(VendorProductList.DBFindEnum.ByEntityIDActive, Vendor.EntityID)
                 End If
                 ' Keyed by vendor EntityID. Hashtable.Add throws if the same ID appears twice, and
                 ' the Clear above lets Products be set more than once.
@@ -103,7 +103,7 @@ Public Class rptINVVendorProductSales
             ' Every location is loaded into the same list that FetchData searches for each
             ' product's inventory record.
             For Each InventoryLocation As FinancialEntity In _InventoryLocations
-                _InvProducts.DBFind(False, InventoryProductList.DBFindEnum.InventoryForEntity, InventoryLocation.EntityID)
+                _InvProducts.DBFind(False, InventoryProductList.DBFindEnum.ByInventoryID, InventoryLocation.EntityID)
             Next
         End Set
         Get
@@ -351,7 +351,7 @@ Public Class rptINVVendorProductSales
         If _ProductEnumerator.MoveNext Then
             eArgs.EOF = False
             _Product = _ProductEnumerator.Current
-            _InvProduct = _InvProducts.Find(InventoryProductList.FindEnum.ProductID, _Product.ProductID)
+            _InvProduct = _InvProducts.Find(InventoryProductList.FindEnum.ByProductID, _Product.ProductID)
         Else
             eArgs.EOF = True
             _Product = Nothing

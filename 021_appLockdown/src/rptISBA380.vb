@@ -785,17 +785,17 @@ Public Class rptISBA380
 
         _Accounts = _ReceiptAccounts
         _AccountEnumerator = _Accounts.GetLockedEnumerator
-        BankAccounts.DBFind(BankAccountList.DBFindEnum.dbfEnumAllBankAccounts, 0, True)
-        CashDrawers.DBFind(CashDrawerList.DBFindEnum.dbfEnumAllDrawers, 0, True)
-        SiteFunds.DBFind(True, FinancialEntityList.DBFindEnum.dbfByEntityType, FinancialEntity.EntityType.SiteFund)
-        Vendors.DBFind(True, FinancialEntityList.DBFindEnum.dbfByEntityType, FinancialEntity.EntityType.Vendor)
-        CustomerSites.DBFind(True, FinancialEntityList.DBFindEnum.dbfByEntityType, FinancialEntity.EntityType.CustomerSite)
-        Products.DBFind(True, ProductList.DBFindEnum.dbfEnumAllProducts, 0)
+        BankAccounts.DBFind(BankAccountList.DBFindEnum.All, 0, True)
+        CashDrawers.DBFind(CashDrawerList.DBFindEnum.All, 0, True)
+        SiteFunds.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.SiteFund)
+        Vendors.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Vendor)
+        CustomerSites.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.CustomerSite)
+        Products.DBFind(True, ProductList.DBFindEnum.All, 0)
         ' AllEntities is loaded only when ShowDetails is set, and it is read only inside the
         ' ShowDetails branch of Detail_Format.
         If _bShowDetails Then
             AllEntities = New FinancialEntityList
-            AllEntities.DBFind(True, FinancialEntityList.DBFindEnum.dbfAllEntities, 0)
+            AllEntities.DBFind(True, FinancialEntityList.DBFindEnum.All, 0)
         End If
 
         If _bUseSinceDate Then 'If a sincedate, then load the account change information
@@ -954,7 +954,7 @@ Public Class rptISBA380
                     End If
             End Select
 
-        ElseIf _Account.Type = Account.AccountType.Revenue Then
+        ElseIf _Account.Type = Account.AccountType.Income Then
 
             PseudoBalance = _Account.Balance - _StartAcctChanges.GetBalanceChangeByID(_Account.AccountID, _Account.IsDebitBalance)
 
@@ -985,7 +985,7 @@ Public Class rptISBA380
                     End If
             End Select
 
-        ElseIf _Account.Type = Account.AccountType.NetAssets Then 'adjust the resources by the REplug
+        ElseIf _Account.Type = Account.AccountType.Equity Then 'adjust the resources by the REplug
             If _Account.AccountNumber = 9000 Then
                 If _REAdjust.ContainsKey(_Account.SubAccountKey) Then
                     Balance += _REAdjust(_Account.SubAccountKey)
@@ -1052,7 +1052,7 @@ Public Class rptISBA380
 
         Do While _AccountEnumerator.MoveNext And Not Found
             _Account = _AccountEnumerator.Current
-            If _Account.AccountNumber <> 1999 And _Account.AccountNumber <> 2999 And _Account.Type <> Account.AccountType.PickList And _Account.Type <> Account.AccountType.Corporate Then
+            If _Account.AccountNumber <> 1999 And _Account.AccountNumber <> 2999 And _Account.Type <> Account.AccountType.CollectCommissary And _Account.Type <> Account.AccountType.Inventory Then
                 Found = True
                 Exit Do
             End If

@@ -58,7 +58,7 @@ Public Class rptISBABalancing
             If BankAccountID = 0 Then
                 GlobalSettings.BankAccounts.CopyInto(_BankAccounts.BaseDataset, "", DataViewRowState.CurrentRows)
             Else
-                _BankAccounts.DBFind(BankAccountList.DBFindEnum.BankAccountID, _BankAccountID)
+                _BankAccounts.DBFind(BankAccountList.DBFindEnum.ByID, _BankAccountID)
             End If
             _BankAccountEnumerator = _BankAccounts.GetLockedEnumerator
         End Set
@@ -455,14 +455,14 @@ Public Class rptISBABalancing
             _BankAccount = _BankAccountEnumerator.Current
             ' Only the account numbers in the filter below are kept, and Detail_Format sums just
             ' 1100 and 1050 from them.
-            _Accounts.DBFind(True, AccountList.DBFindEnum.BankAccountID, _BankAccount.BankAccountID)
+            _Accounts.DBFind(True, AccountList.DBFindEnum.AllByBankAccountID, _BankAccount.BankAccountID)
             Dim strWHERE As String = "AccountNumber = 1000 OR AccountNumber = 1100 OR AccountNumber = 1050 OR AccountNumber = 2100 OR AccountNumber = 2000 OR AccountNumber = 5301" &
             " OR AccountNumber = 5600 OR AccountNumber = 5606 OR AccountNumber = 5303 OR AccountNumber = 5602 OR AccountNumber = 5603 OR AccountNumber = 5360" &
             " OR AccountNumber = 4603 OR AccountNumber = 4601 OR AccountNumber = 4600 OR AccountNumber = 4606 OR AccountNumber = 4350 OR AccountNumber = 4360"
             Dim strORDER As String = "Type ASC, AccountNumber ASC, SubAccountKey ASC, EntityID ASC"
             _Accounts.ActivateFilter(strWHERE, strORDER, DataViewRowState.CurrentRows)
 
-            _Reconciles.DBFind(ReconcileList.DBFindEnum.BankAccountID, 0, _BankAccount.BankAccountID)
+            _Reconciles.DBFind(ReconcileList.DBFindEnum.AllByBankAccountID, 0, _BankAccount.BankAccountID)
             ' Sorting descending puts the most recent statement dated on or before SinceDate at
             ' index 0.
             _Reconciles.ActivateFilter("StatementDate <= '" & Me.SinceDate & "'", "StatementDate DESC", DataViewRowState.CurrentRows)

@@ -144,7 +144,7 @@ Public Class rptISBACar1
             If BankAccountID = 0 Then
                 Globals.GlobalSettings.BankAccounts.CopyInto(_BankAccounts.BaseDataset, "", System.Data.DataViewRowState.CurrentRows)
             Else
-                _BankAccounts.DBFind(BankAccountList.DBFindEnum.iBankAccountID, _BankAccountID)
+                _BankAccounts.DBFind(BankAccountList.DBFindEnum.ByID, _BankAccountID)
             End If
             _BankAccountEnumerator = _BankAccounts.GetLockedEnumerator
         End Set
@@ -945,14 +945,14 @@ Public Class rptISBACar1
 
             For Each Account In _Accounts
                 Select Case Account.Type
-                    Case Account.AccountType.SpecialAccount
+                    Case Account.AccountType.Asset
                         iBalanceBegin += (Account.Balance - _StartAcctChanges.GetBalanceChangeByID(Account.AccountID, Account.IsDebitBalance))
                         iBalanceEnd += (Account.Balance - _AccountChanges.GetBalanceChangeByID(Account.AccountID, Account.IsDebitBalance))
 
-                    Case Account.AccountType.Transfer
+                    Case Account.AccountType.Income
                         iDisburseBegin += (Account.Balance - _AccountChanges.GetBalanceChangeByID(Account.AccountID, Account.IsDebitBalance)) - (Account.Balance - _StartAcctChanges.GetBalanceChangeByID(Account.AccountID, Account.IsDebitBalance))
 
-                    Case Account.AccountType.TransferIn
+                    Case Account.AccountType.Expense
                         iReceiptBegin += (Account.Balance - _AccountChanges.GetBalanceChangeByID(Account.AccountID, Account.IsDebitBalance)) - (Account.Balance - _StartAcctChanges.GetBalanceChangeByID(Account.AccountID, Account.IsDebitBalance))
 
                 End Select
@@ -970,7 +970,7 @@ Public Class rptISBACar1
         If _BankAccountEnumerator.MoveNext() Then
             eArgs.EOF = False
             _BankAccount = _BankAccountEnumerator.Current
-            _Accounts.DBFind(True, AccountList.DBFindEnum.iBankAccountAccounts, _BankAccount.BankAccountID)
+            _Accounts.DBFind(True, AccountList.DBFindEnum.AllByBankAccountID, _BankAccount.BankAccountID)
 
             Dim sFilter As String
             sFilter = "AccountNumber = " & CStr(1000L) & " OR " &

@@ -1301,7 +1301,7 @@ Public Class rptInmatePayrollDetails
             ' Regular pay is days times daily rate when DaysPaid is exactly 30, when payroll is
             ' weekly, or when monthly-by-day payroll meets a daily pay type. Any other case pays
             ' the flat monthly rate. Example: 12 days at 1.50 gives 18.00.
-            If _PayrollDetail.DaysPaid = 30 OrElse GlobalSettings.UserOptions.PayrollMethod("") = Transaction.PayrollType.Weekly OrElse (GlobalSettings.UserOptions.PayrollMethod("") = Transaction.PayrollType.MonthlyByDay AndAlso (_JobPayGrade.PayType = JobPayGrade.PayTypes.DailyRegular OrElse _JobPayGrade.PayType = JobPayGrade.PayTypes.DailySpecial)) Then
+            If _PayrollDetail.DaysPaid = 30 OrElse GlobalSettings.UserOptions.PayrollMethod("") = Transaction.PayrollType.Weekly OrElse (GlobalSettings.UserOptions.PayrollMethod("") = Transaction.PayrollType.MonthlyByDay AndAlso (_JobPayGrade.PayType = JobPayGrade.PayTypes.DaysAssigned OrElse _JobPayGrade.PayType = JobPayGrade.PayTypes.DaysWorked)) Then
                 dRegularPay += _PayrollDetail.DaysPaid * _PayrollDetail.DailyRate
             Else
                 dRegularPay += _PayrollDetail.MonthlyRate
@@ -1329,17 +1329,17 @@ Public Class rptInmatePayrollDetails
             ' The rate shown depends only on the pay grade's type. An unmatched type or a zero
             ' rate leaves the column blank.
             Select Case _JobPayGrade.PayType
-                Case JobPayGrade.PayTypes.BonusHourly
+                Case JobPayGrade.PayTypes.BonusOnly
                     dRate = _JobPayGrade.PayRateBonusHourly
-                Case JobPayGrade.PayTypes.DailyRegular
+                Case JobPayGrade.PayTypes.DaysAssigned
                     dRate = _JobPayGrade.PayRateDaily
-                Case JobPayGrade.PayTypes.DailySpecial
+                Case JobPayGrade.PayTypes.DaysWorked
                     dRate = _JobPayGrade.PayRateDaily
-                Case JobPayGrade.PayTypes.Hourly
+                Case JobPayGrade.PayTypes.HoursWorked
                     dRate = _JobPayGrade.PayRateHourly
-                Case JobPayGrade.PayTypes.MonthlyRegular
+                Case JobPayGrade.PayTypes.MonthsAssigned
                     dRate = _JobPayGrade.PayRateMonthly
-                Case JobPayGrade.PayTypes.MonthlySpecial
+                Case JobPayGrade.PayTypes.MonthsOverrideable
                     dRate = _JobPayGrade.PayRateMonthly
             End Select
 
@@ -1402,9 +1402,9 @@ Public Class rptInmatePayrollDetails
                 _PayrollTransaction = _PayrollTransEnumerator.Current
                 ' Each row needs the chain transaction, assignment, pay grade, job, because
                 ' Detail_Format reads all of them.
-                _PayrollDetail = _PayrollDetails.Find(PayrollDetailList.FindEnum.ReceiptIDIndex, _PayrollTransaction.TransactionID)
-                _PayrollTransDetail = _PayrollTransDetails.Find(TransactionDetailList.FindEnum.ReceiptIDIndex, _PayrollTransaction.TransactionID)
-                _JobAssignment = _JobAssignments.Find(JobAssignmentsList.FindEnum.ID, _PayrollTransaction.JobAssignmentID)
+                _PayrollDetail = _PayrollDetails.Find(PayrollDetailList.FindEnum.ByTransactionID, _PayrollTransaction.TransactionID)
+                _PayrollTransDetail = _PayrollTransDetails.Find(TransactionDetailList.FindEnum.ByTransactionID, _PayrollTransaction.TransactionID)
+                _JobAssignment = _JobAssignments.Find(JobAssignmentsList.FindEnum.ByJobAssignmentID, _PayrollTransaction.JobAssignmentID)
                 _JobPayGrade = _JobPayGrades.Find(_JobAssignment.JobPayGradeID)
                 _Job = _Jobs.Find(_JobPayGrade.JobID)
             Else

@@ -64,8 +64,8 @@ Public Class rptInmateTransactions
         ' Entities for both primary and secondary IDs are loaded here, so Find can resolve either
         ' side of a transfer. Transactions must be assigned before the report runs, because
         ' _Transactions is read here.
-        _Entities.DBFind(True, FinancialEntityList.DBFindEnum.dbfByTransactionPrimaryEntityTrans, _Transactions.BuildPrimaryEntityIDList())
-        _Entities.DBFind(False, FinancialEntityList.DBFindEnum.dbfByTransactionPrimaryEntityTrans, _Transactions.BuildSecEntityIDList())
+        _Entities.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, _Transactions.BuildPrimaryEntityIDList())
+        _Entities.DBFind(False, FinancialEntityList.DBFindEnum.EntityIDList, _Transactions.BuildSecEntityIDList())
     End Sub
 
     Private Sub PageHeader_Format(sender As Object, e As EventArgs) Handles PageHeader.Format
@@ -101,7 +101,7 @@ Public Class rptInmateTransactions
         ' On the very first format, before any fetch, visibility is left as designed.
         If Not _Transaction Is Nothing Then
             ' These two types never print a row. They also add nothing to the total.
-            If _Transaction.Type <> Transaction.TransactionTypeEnum.inInmateDeposit AndAlso _Transaction.Type <> Transaction.TransactionTypeEnum.outInmateCashStoreDeposit Then
+            If _Transaction.Type <> Transaction.TransactionType.inInmateDeposit AndAlso _Transaction.Type <> Transaction.TransactionType.outInmateCashStoreDeposit Then
 
                 Detail.Visible = True
 
@@ -124,7 +124,7 @@ Public Class rptInmateTransactions
                     lblType.Text = _Transaction.DisplayType
                     ' Cash adjustments and arrest fees show "CASH". Other rows show the check
                     ' number when it is positive, and blank otherwise.
-                    If (_Transaction.Type = Transaction.TransactionTypeEnum.inCash AndAlso _Transaction.AddType = Transaction.AddTypeEnum.Adjust) OrElse _Transaction.Type = Transaction.TransactionTypeEnum.inArrestFee Then
+                    If (_Transaction.Type = Transaction.TransactionType.Add AndAlso _Transaction.AddType = Transaction.AddTypeEnum.ManualAdjustment) OrElse _Transaction.Type = Transaction.TransactionType.inArrestFee Then
                         lblNumCash.Text = "CASH"
                     Else
                         If _Transaction.CheckNumber > 0 Then
@@ -157,7 +157,7 @@ Public Class rptInmateTransactions
     ''' row is supplied, so a failed MoveNext ends the detail rows.
     ''' </summary>
     Private Sub InmateTrans_FetchData(sender As Object, eArgs As FetchEventArgs) Handles Me.FetchData
-        If Not _Transaction Is Nothing AndAlso (_Transaction.Type = Transaction.TransactionTypeEnum.inInmateFinTrans OrElse _Transaction.Type = Transaction.TransactionTypeEnum.outInmateFinTrans) AndAlso Not _SecEntityPrinting Then
+        If Not _Transaction Is Nothing AndAlso (_Transaction.Type = Transaction.TransactionType.inInmateFinTrans OrElse _Transaction.Type = Transaction.TransactionType.outInmateFinTrans) AndAlso Not _SecEntityPrinting Then
             _Entity = _Entities.Find(_Transaction.SecEntityID)
             If Not _Entity Is Nothing Then
                 If _Entity.EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then

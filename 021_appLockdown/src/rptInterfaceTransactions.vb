@@ -122,7 +122,7 @@ Partial Public Class rptInterfaceTransactions
         ' Otherwise the section is hidden, so the footer totals match the visible rows.
         If _InterfaceTransaction Is Nothing = False Then
 
-            _Transactions.DBFind(True, TransactionList.DBFindEnum.InterfaceTransactionID, _InterfaceTransaction.TransactionID)
+            _Transactions.DBFind(True, TransactionList.DBFindEnum.TransactionByID, _InterfaceTransaction.TransactionID)
 
             If _Transactions.Count > 0 Then
                 ' If several transactions share the interface ID, only the first is used.

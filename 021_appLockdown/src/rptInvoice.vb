@@ -36,8 +36,8 @@ Public Class rptInvoice
         _iPageNumber = 0
         ' Customer details and price lists are loaded once for all invoices, and Detail_Format
         ' looks each invoice up in them.
-        _CustomerDetails.DBFind(CustomerDetailList.DBFindEnum.ListOfCustomerSiteIDs, Invoices.BuildCustomerSiteIDList)
-        _PriceLists.DBFind(PriceListList.DBFindEnum.ListOfPriceListIDs, _CustomerDetails.BuildList(CustomerDetailList.BuildListEnum.PriceListIDs))
+        _CustomerDetails.DBFind(CustomerDetailList.DBFindEnum.ByEntityIDList, Invoices.BuildCustomerSiteIDList)
+        _PriceLists.DBFind(PriceListList.DBFindEnum.ByIDList, _CustomerDetails.BuildList(CustomerDetailList.BuildListEnum.PriceListID))
     End Sub
 
     Private Sub PageHeader_Format(ByVal sender As Object, ByVal e As EventArgs) Handles PageHeader.Format
@@ -70,10 +70,10 @@ Public Class rptInvoice
             Dim InvoiceDetails As InvoiceDetailList = New InvoiceDetailList
             Dim Entities As CustomerEntityList = New CustomerEntityList
             Dim Invoice As libLockdown.Invoice = Invoices(_iIndex)
-            InvoiceDetails.DBFind(True, InvoiceDetailList.DBFindEnum.ListOfInvoiceIDs, Invoice.InvoiceID)
+            InvoiceDetails.DBFind(True, InvoiceDetailList.DBFindEnum.ByInvoiceID, Invoice.InvoiceID)
             InvoiceDetails.ActivateFilter("", "OrderEntityID ASC")
             Dim CustomerDetail As CustomerDetail = _CustomerDetails.Find(Invoice.CustomerSiteID)
-            Dim PriceList As PriceList = _PriceLists.Find(PriceListList.FindEnum.PriceListID, CustomerDetail.PriceListID)
+            Dim PriceList As PriceList = _PriceLists.Find(PriceListList.FindEnum.ByID, CustomerDetail.PriceListID)
             Dim TotalResidents As Integer = 0
             Dim OrderEntityID As Integer = 0
             For Each InvoiceDetail As InvoiceDetail In InvoiceDetails

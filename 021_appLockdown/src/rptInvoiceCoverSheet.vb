@@ -144,7 +144,7 @@ Public Class rptInvoiceCoverSheet
 
             Dim oTransactions As InvoiceDetailList
             oTransactions = New InvoiceDetailList
-            oTransactions.DBFind(True, InvoiceDetailList.DBFindEnum.eInvoiceID, _Invoice.InvoiceID)
+            oTransactions.DBFind(True, InvoiceDetailList.DBFindEnum.ByInvoiceID, _Invoice.InvoiceID)
 
             oTransactions.GetTotals("", 0, 0, 0, 0, 0, True, False, False, 0, _CommissionTotal, False, True, 0, 0, 0, _CommissionExempt)
 

@@ -30,7 +30,7 @@ Partial Public Class rptInvoiceResidents
                 Dim s As Object = String.Copy(Value.Replace("'", "")) '---- just in case
                 For Each ss As String In s.Split(",")
                     If ss.Length > 0 Then
-                        Dim p As Product = GlobalSettings.SiteProducts.Find(ProductList.FindEnum.FindbyID, ss)
+                        Dim p As Product = GlobalSettings.SiteProducts.Find(ProductList.FindEnum.ByProductID, ss)
                         If p IsNot Nothing Then
                             _sSubTitle &= ss & " " & p.ShortDescription & " " & MoneyFormat(p.SalePrice).ToString & vbCrLf
                         End If

@@ -53,7 +53,7 @@ Public Class rptInvoiceSalesByLoc
             For Each oTransaction In _InvoiceTransactions
                 ' Voided transactions add no detail rows, so they count in no location, total or
                 ' tax check.
-                If Not oTransaction.IsVoided Then _InvoiceDetails.DBFind(False, InvoiceDetailList.DBFindEnum.InvoiceID, oTransaction.InvoiceID)
+                If Not oTransaction.IsVoided Then _InvoiceDetails.DBFind(False, InvoiceDetailList.DBFindEnum.ByInvoiceID, oTransaction.InvoiceID)
             Next
 
             ' Sorting by location puts equal locations next to each other, so the loop below only
@@ -1048,7 +1048,7 @@ Public Class rptInvoiceSalesByLoc
         Dim oPriceList As PriceList
         Dim oPriceLists As New PriceListList
 
-        oPriceLists.DBFind(True, PriceListList.DBFindEnum.PriceListID, _InvoiceDetails.BuildUniqueIDList(InvoiceDetailList.BuildListTypeEnum.PriceListID), True)
+        oPriceLists.DBFind(True, PriceListList.DBFindEnum.ByIDList, _InvoiceDetails.BuildUniqueIDList(InvoiceDetailList.BuildListTypeEnum.PriceListID), True)
         For Each oPriceList In oPriceLists
             ' Any one taxable price list turns on the tax columns for the whole report.
             _ShowTax = _ShowTax OrElse oPriceList.IsTaxable

@@ -980,7 +980,7 @@ Public Class rptInvoices
             dsList = New InvoiceList
             dsDetailList = New InvoiceDetailList
 
-            dsList.DBFind(InvoiceList.DBFindEnum.dbInvoiceID, _Transaction.InvoiceID)
+            dsList.DBFind(InvoiceList.DBFindEnum.ByInvoiceID, _Transaction.InvoiceID)
 
             ' Reset on every row, because a hidden credit invoice sets this to False and the
             ' section object is reused for the next record.
@@ -1010,7 +1010,7 @@ Public Class rptInvoices
             ' whatever they held.
             If _HideProfit = False Then
 
-                dsDetailList.DBFind(True, InvoiceDetailList.DBFindEnum.dbInvoiceID, _Transaction.InvoiceID)
+                dsDetailList.DBFind(True, InvoiceDetailList.DBFindEnum.ByInvoiceID, _Transaction.InvoiceID)
                 ' Only lSales is kept from this call; the lTmp values are overwritten by each of
                 ' the four calls and never read.
                 dsDetailList.GetTotals("", 0, lSales, lTmpCredits, lTmpCost, lTmpCreditCost, True, False)

@@ -660,7 +660,7 @@ Public Class rptMOChecks
         _iPageNumber = 0
         ' Loads every user into whatever list Users holds, so Detail_Format can resolve UserID to
         ' a name.
-        _Users.DBFind(UserList.DBFindEnum.All, 0)
+        _Users.DBFind(UserList.DBFindEnum.AllUsers, 0)
 
         modReports.FormatHeader(ReportHeader)
         modReports.FormatPageFooter(PageFooter)
@@ -811,7 +811,7 @@ Public Class rptMOChecks
             If _Transaction Is Nothing = False Then
                 ' The matching detail is looked up per transaction so that Detail_Format can check
                 ' its RedirectEntityId.
-                _TransactionDetail = _TransactionDetails.Find(TransactionDetailList.FindEnum.TransactionID, _Transaction.TransactionID)
+                _TransactionDetail = _TransactionDetails.Find(TransactionDetailList.FindEnum.ByTransactionID, _Transaction.TransactionID)
             Else
                 ' Cleared so a detail from the previous record is never paired with this one.
                 _TransactionDetail = Nothing

@@ -531,7 +531,7 @@ Public Class rptMailMerge
 
                         Dim ResidentDebtMailMerge As New rptResDebtMailMerge
                         Dim TempTransactions As New TransactionList
-                        TempTransactions.DBFind(True, TransactionList.DBFindEnum.DBFindActiveDebtsByEntityID, Me._Resident.EntityID)
+                        TempTransactions.DBFind(True, TransactionList.DBFindEnum.ActiveBillsByEntity, Me._Resident.EntityID)
 
                         ' Lists the resident's open, non-voided transactions of type 4000. A
                         ' period letter adds the _StartDate to _EndDate window on DatePosted.
@@ -599,7 +599,7 @@ Public Class rptMailMerge
                     If Not Me._ExternalContact Then
                         ' Only the first home contact is used. When there is none, a new contact
                         ' object from the list stands in.
-                        Me._Contacts.DBFind(ContactList.DBFindEnum.DBFindPrimaryEntityHomeContacts, _Resident.EntityID, Contact.ContactType.Resident)
+                        Me._Contacts.DBFind(ContactList.DBFindEnum.ByEntityIDAndType, _Resident.EntityID, Contact.ContactType.Primary)
                         If Me._Contacts.Count > 0 Then
                             Me._Contact = Me._Contacts(0)
                             'Old way had multiple contacts inthe list at once. Can't do that if the list is defined as a property. It must be selfcontained. This normally wouldn;t be a problem because you wouldn;t need more than one contact,,,
@@ -763,7 +763,7 @@ Public Class rptMailMerge
             End If
 
             If Me._BondDetail Is Nothing = False Then
-                Me._CourtContacts.DBFind(ContactList.DBFindEnum.DBFindEntityContactPositionId, Me._BondDetail.CourtContactID)
+                Me._CourtContacts.DBFind(ContactList.DBFindEnum.ByID, Me._BondDetail.CourtContactID)
                 If Me._CourtContacts.Count > 0 Then
                     Me._CourtContact = Me._CourtContacts(0)
                 Else
@@ -776,7 +776,7 @@ Public Class rptMailMerge
             'Verify Payment Plan exists
             If Me._PaymentPlan Is Nothing = False Then
                 Dim PlanPayments As New TransactionList
-                PlanPayments.DBFind(True, TransactionList.DBFindEnum.DBFindPlanPayments, Me._PaymentPlan.PaymentPlanID)
+                PlanPayments.DBFind(True, TransactionList.DBFindEnum.BillPaymentsByPaymentPlanID, Me._PaymentPlan.PaymentPlanID)
                 If PlanPayments.Count > 0 Then
                     Me._LastPayment = PlanPayments(0)
                 End If

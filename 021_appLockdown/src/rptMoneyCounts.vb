@@ -48,7 +48,7 @@ Public Class rptMoneyCounts
         Set(value)
             _ShowCountedBy = CBool(value)
             If value = True Then
-                _Users.DBFind(UserList.DBFindEnum.dbfID, 0)
+                _Users.DBFind(UserList.DBFindEnum.AllUsers, 0)
             End If
         End Set
     End Property
@@ -656,7 +656,7 @@ Public Class rptMoneyCounts
 
         ' Inactive drawers are loaded too, so counts made on drawers that were later deactivated
         ' still print.
-        _Drawers.DBFind(CashDrawerList.DBFindEnum.dbfIncludeInactive, 0)
+        _Drawers.DBFind(CashDrawerList.DBFindEnum.All, 0)
 
     End Sub
 
@@ -704,7 +704,7 @@ Public Class rptMoneyCounts
             Exit Sub
         End If
 
-        drawer = _Drawers.Find(CashDrawerList.FindEnum.fIndex, _Transaction.CashDrawerID)
+        drawer = _Drawers.Find(CashDrawerList.FindEnum.ByID, _Transaction.CashDrawerID)
         If drawer IsNot Nothing Then
             Detail.Visible = True
         Else

@@ -834,7 +834,7 @@ Public Class rptMoneyReceiptsPRITANIX
 		If _iPageNumber = 0 Then
 			PageHeader.Visible = True
 		Else
-			PageHeader.Visible = libLockdown.GlobalSettings.UserOptions.ShowReportHeaderFooter
+			PageHeader.Visible = libLockdown.Globals.GlobalSettings.UserOptions.ShowReportHeaderFooter
 		End If
 
 		' The report header appears on the first page only, so later pages repeat the title here.
@@ -923,7 +923,7 @@ Public Class rptMoneyReceiptsPRITANIX
     Private Sub MoneyReceipts_FetchData(ByVal sender As System.Object, ByVal e As GrapeCity.ActiveReports.SectionReport.FetchEventArgs) Handles Me.FetchData
 		If _TransactionEnumerator.MoveNext Then
 			_Transaction = _TransactionEnumerator.Current
-			_Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.ByID, _Transaction.PrimaryEntityID)
+			_Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityID, _Transaction.PrimaryEntityID)
 			' Each transaction's PrimaryEntityID and UserID must resolve to a record. Only the
 			' first match from each lookup is used.
 			_Entity = _Entities.Item(0)

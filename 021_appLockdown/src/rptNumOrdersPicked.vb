@@ -26,7 +26,7 @@ Public Class rptNumOrdersPicked
             _CustomerEntities = Value
             _Users.Clear()
             For Each _CustomerEntity In _CustomerEntities
-                _Users.DBFind(False, UserList.DBFindEnum.UseID, _CustomerEntity.PickerID)
+                _Users.DBFind(False, UserList.DBFindEnum.ByUserID, _CustomerEntity.PickerID)
             Next
             ' Sorting before the enumerator is taken makes the detail rows come out in user-name
             ' order.
@@ -580,7 +580,7 @@ Public Class rptNumOrdersPicked
             Dim oInventoryDetail As InventoryDetail
             Dim iQtyOrdered As Integer = 0
             For Each oCustomerEntity In _CustomerEntities
-                oInventoryDetailList.DBFind(True, InventoryDetailList.DBFindEnum.UseParent, oCustomerEntity.TransactionID)
+                oInventoryDetailList.DBFind(True, InventoryDetailList.DBFindEnum.ByTransactionID, oCustomerEntity.TransactionID)
                 ' A load by parent TransactionID can hold lines for other entities in the
                 ' transaction. This filter keeps only this order's lines.
                 oInventoryDetailList.ActivateFilter("CustomerEntityID = " & oCustomerEntity.CustomerEntityID)

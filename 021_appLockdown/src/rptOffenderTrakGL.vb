@@ -112,9 +112,9 @@ Public Class rptOffenderTrakGL
             Dim oTransactionList As New libLockdown.TransactionList
             Dim oTransaction As libLockdown.Transaction
             Dim bTrue As Boolean = True
-            oTransactionList.DBFind(bTrue, libLockdown.TransactionList.DBFindEnum.TransactionID, _PRITANIXTransaction.TransactionID)
+            oTransactionList.DBFind(bTrue, libLockdown.TransactionList.DBFindEnum.TransactionByID, _PRITANIXTransaction.TransactionID)
             oTransaction = oTransactionList.Item(0)
-            oFinancialEntityList.DBFind(bTrue, libLockdown.FinancialEntityList.DBFindEnum.PrimaryEntityID, _PRITANIXTransaction.PrimaryEntityID)
+            oFinancialEntityList.DBFind(bTrue, libLockdown.FinancialEntityList.DBFindEnum.EntityID, _PRITANIXTransaction.PrimaryEntityID)
             If oFinancialEntityList.Count > 0 Then
                 oFinancialEntity = oFinancialEntityList.Item(0)
                 ' Only residents get an ID; other entities show a blank ID.

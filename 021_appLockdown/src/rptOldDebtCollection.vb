@@ -226,7 +226,7 @@ Public Class rptOldDebtCollection
 
 			' The during-stay debt covers the window from that earlier open date up to the release
 			' date.
-			_DuringDebtAmount = TransactionList.DBSum(TransactionList.DBSumEnum.AccountBalance, _Transaction.PrimaryEntityID, 0, 0, dtEndDate, dtStartDate)
+			_DuringDebtAmount = TransactionList.DBSum(TransactionList.DBSumEnum.UnpaidDebt, _Transaction.PrimaryEntityID, 0, 0, dtEndDate, dtStartDate)
 			' Ascending order puts this resident's first transaction after the release at item 0.
 			_OpenTransactions.ActivateFilter("PrimaryEntityID = " & _Transaction.PrimaryEntityID & " AND TransactionID > " & _Transaction.TransactionID, "TransactionID ASC", DataViewRowState.CurrentRows)
 
@@ -247,7 +247,7 @@ Public Class rptOldDebtCollection
 				transList.DeactivateFilter()
 			End If
 
-			Dim afterDebt As Integer = TransactionList.DBSum(TransactionList.DBSumEnum.AccountBalance, _Transaction.PrimaryEntityID, 0, 0, dtStartDate, dtEndAfter)
+			Dim afterDebt As Integer = TransactionList.DBSum(TransactionList.DBSumEnum.UnpaidDebt, _Transaction.PrimaryEntityID, 0, 0, dtStartDate, dtEndAfter)
 			' A credit after release counts as no debt; for example, a sum of -1500 is shown and
 			' totalled as 0.
 			If afterDebt > 0 Then

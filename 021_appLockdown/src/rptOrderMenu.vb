@@ -61,13 +61,13 @@ Public Class rptOrderMenu
         Set(ByVal Value As Restriction)
             _Restriction = Value
             _RestrictionLimits = New RestrictionLimitList
-            _RestrictionLimits.DBFind(RestrictionLimitList.DBFindEnum.Restriction, _Restriction.RestrictionID)
+            _RestrictionLimits.DBFind(RestrictionLimitList.DBFindEnum.ByRestrictionID, _Restriction.RestrictionID)
 
-            _UnlimitedGroups = _RestrictionLimits.Find(RestrictionLimitList.FindEnum.LimitType, RestrictionLimit.RestrictionLimitType.UnlimitedGroup, Nothing)
-            _LimitedGroups = _RestrictionLimits.Find(RestrictionLimitList.FindEnum.LimitType, RestrictionLimit.RestrictionLimitType.LimitedGroup, Nothing)
-            _UnlimitedProducts = _RestrictionLimits.Find(RestrictionLimitList.FindEnum.LimitType, RestrictionLimit.RestrictionLimitType.UnlimitedProduct, Nothing)
-            _LimitedProducts = _RestrictionLimits.Find(RestrictionLimitList.FindEnum.LimitType, RestrictionLimit.RestrictionLimitType.LimitedProduct, Nothing)
-            _AllProducts = _RestrictionLimits.Find(RestrictionLimitList.FindEnum.LimitType, RestrictionLimit.RestrictionLimitType.UnlimitedSite, Nothing)
+            _UnlimitedGroups = _RestrictionLimits.Find(RestrictionLimitList.FindEnum.ByType, RestrictionLimit.RestrictionLimitType.TotalUnlimitedGroups, Nothing)
+            _LimitedGroups = _RestrictionLimits.Find(RestrictionLimitList.FindEnum.ByType, RestrictionLimit.RestrictionLimitType.TotalLimitedGroups, Nothing)
+            _UnlimitedProducts = _RestrictionLimits.Find(RestrictionLimitList.FindEnum.ByType, RestrictionLimit.RestrictionLimitType.TotalUnlimitedProducts, Nothing)
+            _LimitedProducts = _RestrictionLimits.Find(RestrictionLimitList.FindEnum.ByType, RestrictionLimit.RestrictionLimitType.TotalLimitedProducts, Nothing)
+            _AllProducts = _RestrictionLimits.Find(RestrictionLimitList.FindEnum.ByType, RestrictionLimit.RestrictionLimitType.TotalAllProducts, Nothing)
 
         End Set
     End Property
@@ -121,7 +121,7 @@ Public Class rptOrderMenu
         Set(ByVal Value As PriceList)
             _PriceList = Value
             If _PriceList IsNot Nothing Then
-                _ProductPrices.DBFind(ProductPriceList.DBFindEnum.PriceList, _PriceList.PriceListID)
+                _ProductPrices.DBFind(ProductPriceList.DBFindEnum.ByPriceListID, _PriceList.PriceListID)
             End If
         End Set
     End Property
@@ -169,7 +169,7 @@ Public Class rptOrderMenu
     Private Function ProductLimited() As Boolean
         Dim Limited As Boolean = False
         Dim Limit As RestrictionLimit
-        Limit = _RestrictionLimits.Find(RestrictionLimitList.FindEnum.Product, _Product.ProductID, Nothing)
+        Limit = _RestrictionLimits.Find(RestrictionLimitList.FindEnum.ByProductID, _Product.ProductID, Nothing)
         If Limit IsNot Nothing Then
 
             If (Limit.QtySingle = 0) Or (Limit.AmountSingle = 0) Then
@@ -196,7 +196,7 @@ Public Class rptOrderMenu
     Private Function ProductGroupLimited() As Boolean
         Dim Limited As Boolean = False
         Dim Limit As RestrictionLimit
-        Limit = _RestrictionLimits.Find(RestrictionLimitList.FindEnum.ProductGroup, _ProductGroup.GroupID, Nothing)
+        Limit = _RestrictionLimits.Find(RestrictionLimitList.FindEnum.ByProductGroupID, _ProductGroup.GroupID, Nothing)
         If Limit IsNot Nothing Then
 
             If (Limit.QtySingle = 0) Or (Limit.AmountSingle = 0) Then
@@ -237,13 +237,13 @@ Public Class rptOrderMenu
                 If SpanishMenu AndAlso _Product.ShortDescriptionSpanish.Trim.Length > 0 Then ProductDescription = _Product.ShortDescriptionSpanish
                 lblProduct.Text = ProductDescription
                 If _ProductPrices IsNot Nothing Then
-                    Dim Price As ProductPrice = _ProductPrices.Find(ProductPriceList.FindEnum.Product, _Product.ProductID)
+                    Dim Price As ProductPrice = _ProductPrices.Find(ProductPriceList.FindEnum.ByProductID, _Product.ProductID)
                     If Price IsNot Nothing And Price.IsActive And Resident IsNot Nothing Then
                         Dim qr As New SetQuantityResponse
-                        _RestrictionCheck.Check(_Product, Price, 1, qr, 0, 0, ProductPrice.CostTypeEnum.Standard)
+                        _RestrictionCheck.Check(_Product, Price, 1, qr, 0, 0, ProductPrice.CostTypeEnum.Resident)
                         ' The check is for a quantity of 1. Both ErrorCode and CanOrder still show
                         ' the price, and any other response hides the item.
-                        If qr.Type = SetQuantityResponse.SetQuantityResponseType.ErrorCode OrElse qr.Type = SetQuantityResponse.SetQuantityResponseType.CanOrder Then
+                        If qr.Type = SetQuantityResponse.SetQuantityResponseType.LowBalance OrElse qr.Type = SetQuantityResponse.SetQuantityResponseType.NotLimited Then
                             lblPrice.Text = MoneyFormatShort(Price.ResidentPrice)
                             ' Out-of-stock items stay on the menu only when the user option allows
                             ' it.

@@ -561,7 +561,7 @@ Public Class rptOrdersPicked
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As EventArgs) Handles Detail.Format
         If (Not (_CustomerEntity Is Nothing)) Then
             Dim tUsers As New libLockdown.UserList
-            tUsers.DBFind(libLockdown.UserList.DBFindEnum.GetUserByID, _CustomerEntity.PickerID)
+            tUsers.DBFind(libLockdown.UserList.DBFindEnum.ByUserID, _CustomerEntity.PickerID)
 
             lblDate.Text = _CustomerEntity.DatePicked
             lblReceipt.Text = _CustomerEntity.CustomerEntityID

@@ -627,7 +627,7 @@ Public Class rptOutStandingItems
 
         Select Case _Transaction.Type
 
-            Case Is = Transaction.TransactionType.tgDeposit
+            Case Is = Transaction.TransactionType.Deposit
 
                 ' siteFund caches the fund of the previous deposit. A lookup runs only when
                 ' PrimaryEntityID changes. The global SiteFunds list is tried first, then the
@@ -648,12 +648,12 @@ Public Class rptOutStandingItems
                 txtComment.Text = "Fund : " & siteFund.Name & vbCrLf & _Transaction.CommentOrig
                 lblNumber.Text = _Transaction.TransactionID
 
-            Case Is = Transaction.TransactionType.tgACH
+            Case Is = Transaction.TransactionType.ACHDeposit
 
                 txtComment.Text = "ACH Deposit : " & _Transaction.CommentOrig
                 lblNumber.Text = _Transaction.TransactionID
 
-            Case Is = Transaction.TransactionType.tgChecks
+            Case Is = Transaction.TransactionType.Check
 
                 txtComment.Text = _Transaction.PayableTo
                 lblNumber.Text = _Transaction.DisplayCheckNumber

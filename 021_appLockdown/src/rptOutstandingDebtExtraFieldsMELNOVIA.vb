@@ -159,7 +159,7 @@ Public Class rptOutstandingDebtExtraFieldsMELNOVIA
         With _Transactions
             ' The row stays hidden unless the customer has at least one non-null transaction.
             Detail.Visible = False
-            If Not .EOF Then
+            If .Count > 0 Then
                 For Each _Transaction In _Transactions
                     If _Transaction IsNot Nothing Then
                         Detail.Visible = True

@@ -74,8 +74,8 @@ Partial Public Class rptPPSCollection
 
         ' Contacts for all residents are loaded once here, then matched to each row in
         ' Detail_Format.
-        _Contacts.DBFind(libLockdown.ContactList.DBFindEnum.FindByFinancialEntityList, sIDs, 1)
-        _EmployerContacts.DBFind(libLockdown.ContactList.DBFindEnum.FindByFinancialEntityList, sIDs, 4)
+        _Contacts.DBFind(libLockdown.ContactList.DBFindEnum.EntityIDListAndType, sIDs, 1)
+        _EmployerContacts.DBFind(libLockdown.ContactList.DBFindEnum.EntityIDListAndType, sIDs, 4)
     End Sub
 
     Private Sub ReportHeader_Format(ByVal sender As Object, ByVal e As EventArgs) Handles ReportHeader.Format
@@ -88,8 +88,8 @@ Partial Public Class rptPPSCollection
         ' FetchData has already advanced _iIndex. _Amounts and _DebtNumbers are read at the same
         ' index, so they must line up with _Residents entry for entry.
         If _Residents.Count > _iIndex Then
-            ecTemp = _Contacts.Find(libLockdown.ContactList.FindEnum.FindByFinancialEntityID, CType(_Residents(_iIndex), FinancialEntity).EntityID)
-            ecEmployer = _EmployerContacts.Find(libLockdown.ContactList.FindEnum.FindByFinancialEntityID, CType(_Residents(_iIndex), FinancialEntity).EntityID)
+            ecTemp = _Contacts.Find(libLockdown.ContactList.FindEnum.ByEntityID, CType(_Residents(_iIndex), FinancialEntity).EntityID)
+            ecEmployer = _EmployerContacts.Find(libLockdown.ContactList.FindEnum.ByEntityID, CType(_Residents(_iIndex), FinancialEntity).EntityID)
 
             lblAccountNumber.Text = CType(_Residents(_iIndex), FinancialEntity).ResidentIDString
             lblLastName.Text = CType(_Residents(_iIndex), FinancialEntity).LastName

@@ -104,7 +104,7 @@ Public Class rptPRITANIXViewDump
             Dim o As New TransactionList()
             ' The type comes from the first match on this transaction ID, so every row's
             ' TransactionID must exist in the transaction list.
-            o.DBFind(True, TransactionList.DBFindEnum.FindByTransactionID, CType(_PRITANIXTransaction.TransactionID, Object))
+            o.DBFind(True, TransactionList.DBFindEnum.TransactionByID, CType(_PRITANIXTransaction.TransactionID, Object))
             lblTransID.Text = CStr(_PRITANIXTransaction.TransactionID)
             lblType.Text = o.Item(0).DisplayType
             lblCRAccount.Text = _PRITANIXTransaction.CreditAccount

@@ -81,7 +81,7 @@ Public Class rptPartnerACHDetails
             ' are none lFundID stays 0.
             If _Transaction.BillType = Transaction.BillTypeEnum.CommissionTransfer OrElse _Transaction.BillType = Transaction.BillTypeEnum.ACHCommissionTransfer Then
                 Dim oTransactions As New TransactionList
-                oTransactions.DBFind(True, TransactionList.DBFindEnum.ByParentTransactionID, _Transaction.ParentTransactionID)
+                oTransactions.DBFind(True, TransactionList.DBFindEnum.ChildTransactions, _Transaction.ParentTransactionID)
                 Dim lFundID As Long
                 If oTransactions.Count > 0 Then
                     For Each oTransaction As Transaction In oTransactions
@@ -89,12 +89,12 @@ Public Class rptPartnerACHDetails
                             lFundID = oTransaction.PrimaryEntityID
                         End If
                     Next
-                    oFinancialEntities.DBFind(True, FinancialEntityList.DBFindEnum.ByFundID, lFundID)
+                    oFinancialEntities.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, lFundID)
                 End If
             ElseIf _Transaction.BillType = Transaction.BillTypeEnum.GoldPass AndAlso _Transaction.PrimaryEntityID = Globals.GlobalSettings.UserOptions.TimedProductFundID Then
-                oFinancialEntities.DBFind(True, FinancialEntityList.DBFindEnum.ByFundID, _Transaction.SecEntityID)
+                oFinancialEntities.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _Transaction.SecEntityID)
             Else
-                oFinancialEntities.DBFind(True, FinancialEntityList.DBFindEnum.ByFundID, _Transaction.PrimaryEntityID)
+                oFinancialEntities.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _Transaction.PrimaryEntityID)
             End If
             If oFinancialEntities.Count > 0 Then
                 Dim oFinancialEntity As FinancialEntity = oFinancialEntities(0)
@@ -104,7 +104,7 @@ Public Class rptPartnerACHDetails
             End If
             ' These rows are shown and totalled negated. A ClrAmount of 2500 prints as
             ' MoneyFormat(-2500) and lowers both totals by 2500.
-            If _Transaction.Type = TransactionType.Deposit OrElse _Transaction.BillType = Transaction.BillTypeEnum.ACHCommissionTransfer OrElse _Transaction.PrimaryEntityID = Globals.GlobalSettings.UserOptions.TimedProductFundID Then
+            If _Transaction.Type = libLockdown.Transaction.TransactionType.Deposit OrElse _Transaction.BillType = Transaction.BillTypeEnum.ACHCommissionTransfer OrElse _Transaction.PrimaryEntityID = Globals.GlobalSettings.UserOptions.TimedProductFundID Then
                 lblAmount.Text = MoneyFormat(_Transaction.ClrAmount * -1)
                 _GrandTotal -= _Transaction.ClrAmount
                 _GroupTotal -= _Transaction.ClrAmount

@@ -650,8 +650,8 @@ Public Class rptPaymentTransactions
         Me.lblTitle.Text = Me._sTitle
         ' Item(0) and Item(1) below assume both lookups each add one entity, in this order. If
         ' either entity is missing, the subtitle line fails.
-        Me._Entities.DBFind(True, FinancialEntityList.DBFindEnum.ivFindID, Me.BillTransaction.PrimaryEntityID)
-        Me._Entities.DBFind(False, FinancialEntityList.DBFindEnum.ivFindID, Me.BillTransaction.SecEntityID)
+        Me._Entities.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Me.BillTransaction.PrimaryEntityID)
+        Me._Entities.DBFind(False, FinancialEntityList.DBFindEnum.EntityID, Me.BillTransaction.SecEntityID)
         lblSubTitle.Text = Me.BillTransaction.TransactionID & " " & Me.BillTransaction.CommentOrig & vbNewLine & _
                         Me._Entities.Item(0).DisplayName & " --Pay To:  " & Me._Entities.Item(1).DisplayName
         Me.lblSubTitle.Visible = True

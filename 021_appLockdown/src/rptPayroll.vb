@@ -26,7 +26,7 @@ Public Class rptPayroll
 
             sFilter = _Transactions.BuildSecEntityIDList
 
-            _Residents.DBFind(True, FinancialEntityList.DBFindEnum.dbfCustomFilter, sFilter)
+            _Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, sFilter)
             _Residents.ActivateFilter("", "LastName ASC, FirstName ASC", DataViewRowState.CurrentRows)
             _ResidentEnumerator = _Residents.GetEnumerator
         End Set

@@ -98,14 +98,14 @@ Public Class rptPerDiemDailyResidents
             eArgs.EOF = False
 
             ' Customer must be set before the report runs.
-            _PerDiemList.DBFind(True, PerDiemList.DBFindEnum.dbfCustomerIDCurrent, Customer.EntityID, _CurrentDate, _CurrentDate, 0)
+            _PerDiemList.DBFind(True, PerDiemList.DBFindEnum.TRI_ByPerDiemEntityIDStartDateEndDate, Customer.EntityID, _CurrentDate, _CurrentDate, 0)
             _Residents.Clear()
 
             For Each pd As PerDiem In _PerDiemList
                 ' Skipping residents already in the list means a resident with several per diem
                 ' entries on the same day is listed only once.
                 If _Residents.Find(pd.EntityID) Is Nothing Then
-                    _Residents.DBFind(False, FinancialEntityList.DBFindEnum.dbfID, pd.EntityID)
+                    _Residents.DBFind(False, FinancialEntityList.DBFindEnum.EntityID, pd.EntityID)
                 End If
             Next
 

@@ -121,7 +121,7 @@ Public Class rptPerDiemResidents
         ' several entries triggers only one DBFind.
         For Each PDEntry In _PerDiemList
             If _Residents.Find(PDEntry.EntityID) Is Nothing Then
-                _Residents.DBFind(False, FinancialEntityList.DBFindEnum.ID, PDEntry.EntityID)
+                _Residents.DBFind(False, FinancialEntityList.DBFindEnum.EntityID, PDEntry.EntityID)
             End If
         Next
         ' Residents print in last-name, first-name order, and their entries are then read per
@@ -138,10 +138,10 @@ Public Class rptPerDiemResidents
         If _iPageNumber = 0 Then
             PageHeader.Visible = True
         Else
-            PageHeader.Visible = ShowReportHeaderFooter()
+            PageHeader.Visible = GlobalSettings.UserOptions.ShowReportHeaderFooter()
         End If
 
-        If RemoveSSNDoBFromPerDiemReport Then
+        If GlobalSettings.UserOptions.RemoveSSNDoBFromPerDiemReport Then
             lblSSNHeader.Visible = False
             lblBirthdateHeader.Visible = False
         End If
@@ -176,7 +176,7 @@ Public Class rptPerDiemResidents
 
         ' Hides the detail cells to match the headers hidden in PageHeader_Format, so the columns
         ' stay aligned.
-        If RemoveSSNDoBFromPerDiemReport Then
+        If GlobalSettings.UserOptions.RemoveSSNDoBFromPerDiemReport Then
             lblSSN.Visible = False
             lblBirthdate.Visible = False
         End If

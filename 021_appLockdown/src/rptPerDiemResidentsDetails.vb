@@ -830,7 +830,7 @@ Public Class rptPerDiemResidentsDetails
             ' loaded twice. Each resident appears once, so the footer count is people, not
             ' entries.
             If _Residents.Find(oPerDiem.EntityID) Is Nothing Then
-                _Residents.DBFind(False, FinancialEntityList.DBFindEnum.dbfeEntity, oPerDiem.EntityID)
+                _Residents.DBFind(False, FinancialEntityList.DBFindEnum.EntityID, oPerDiem.EntityID)
             End If
         Next
 

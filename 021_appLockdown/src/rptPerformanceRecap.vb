@@ -75,7 +75,7 @@ Public Class rptPerformanceRecap
             _Transactions = Value
             ' Residents must be set before Transactions, because this setter immediately loads
             ' residents for the entities in the transaction list.
-            _Residents.DBFind(True, FinancialEntityList.DBFindEnum.ftFacCont, _Transactions.BuildSecEntityIDList)
+            _Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, _Transactions.BuildSecEntityIDList)
         End Set
     End Property
 

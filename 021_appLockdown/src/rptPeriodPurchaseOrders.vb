@@ -108,7 +108,7 @@ Public Class rptPeriodPurchaseOrders
 
         If _PurchaseOrder IsNot Nothing Then
             FinancialEntities = New FinancialEntityList
-            FinancialEntities.DBFind(True, FinancialEntityList.DBFindEnum.Any_EntityID, _PurchaseOrder.PrimaryEntityID)
+            FinancialEntities.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _PurchaseOrder.PrimaryEntityID)
             lblInvoice.Text = _PurchaseOrder.AddNumber
             lblVendor.Text = FinancialEntities.Item(0).DisplayName
             lblDate.Text = _PurchaseOrder.DatePosted
@@ -127,7 +127,7 @@ Public Class rptPeriodPurchaseOrders
         ' True ends the detail rows and lets the report footer print.
         If _PurchaseOrderEnumerator.MoveNext Then
             _PurchaseOrder = _PurchaseOrderEnumerator.Current
-            _PurchaseOrderDetails.DBFind(True, InventoryDetailList.DBFindEnum.Any_TransactionID, _PurchaseOrder.TransactionID)
+            _PurchaseOrderDetails.DBFind(True, InventoryDetailList.DBFindEnum.ByTransactionID, _PurchaseOrder.TransactionID)
             eArgs.EOF = False
         Else
             eArgs.EOF = True

@@ -91,9 +91,9 @@ Public Class rptPhoneACHDetails
             ' When the primary entity is the phone card fund, the resident is the secondary
             ' entity, so the lookup uses SecEntityID instead.
             If _Transaction.PrimaryEntityID = libLockdown.Globals.GlobalSettings.UserOptions.PhoneCardFund("") Then
-                Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.PrimaryEntityID, _Transaction.SecEntityID)
+                Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityID, _Transaction.SecEntityID)
             Else
-                Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.PrimaryEntityID, _Transaction.PrimaryEntityID)
+                Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityID, _Transaction.PrimaryEntityID)
             End If
 
             Dim Entity As libLockdown.FinancialEntity
@@ -106,16 +106,16 @@ Public Class rptPhoneACHDetails
             ' A reversal is shown as a negative amount. A fee reversal takes its fee from the
             ' original transaction found by OrigTransactionID. If that original is not found, no
             ' amount is set and nothing is added to the total.
-            If _Transaction.Type = libLockdown.TransactionType.Reversal Then
+            If _Transaction.Type = libLockdown.Transaction.TransactionType.Reversal Then
                 Dim Reversal As libLockdown.TransactionList = New libLockdown.TransactionList
 
-                Reversal.DBFind(True, libLockdown.TransactionList.DBFindEnum.TransactionID, _Transaction.OrigTransactionID)
+                Reversal.DBFind(True, libLockdown.TransactionList.DBFindEnum.TransactionByID, _Transaction.OrigTransactionID)
                 If Reversal.Count > 0 Then
                     Dim Adjustment As libLockdown.Transaction = Reversal(0)
 
                     Adjustment.LoadDetail()
 
-                    If _Transaction.Detail.SubType = libLockdown.TransactionDetail.SubTypeEnum.Fee Then
+                    If _Transaction.Detail.SubType = libLockdown.TransactionDetail.SubTypeEnum.PhoneACHFeesOnly Then
                         lblAmount.Text = MoneyFormat(Adjustment.Detail.BankingFee * -1)
                         _GrandTotal += (Adjustment.Detail.BankingFee * -1)
                     Else
@@ -124,7 +124,7 @@ Public Class rptPhoneACHDetails
                     End If
                 End If
             Else
-                If _Transaction.Detail.SubType = libLockdown.TransactionDetail.SubTypeEnum.Fee Then
+                If _Transaction.Detail.SubType = libLockdown.TransactionDetail.SubTypeEnum.PhoneACHFeesOnly Then
                     ' A fee row with bill type 28 is hidden and adds nothing to the grand total.
                     If Not _Transaction.BillType = 28 Then
                         _Transaction.LoadDetail()

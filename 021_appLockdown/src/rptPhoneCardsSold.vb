@@ -179,7 +179,7 @@ Public Class rptPhoneCardsSold
             ' When no entity matches, _Entity becomes Nothing and the row is still fetched but
             ' hidden by Detail_Format. The group fields keep their previous values, so that row
             ' causes no group break.
-            _Entities.DBFind(True, FinancialEntityList.DBFindEnum.idEntityID, _ResidentPropertyItem.EntityID)
+            _Entities.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _ResidentPropertyItem.EntityID)
             If _Entities.Count > 0 Then
                 _Entity = _Entities.Item(0)
                 ' These fields are the DataFields of the date and location groups, and a changed

@@ -63,7 +63,7 @@ Public Class rptPinPrintoutCalbemex
     Private Function ResidentName() As String
         Dim sName As String
         sName = ""
-        If libLockdown.GlobalSettings.UserOptions.PrintResidentIDOnPinReport Then
+        If libLockdown.Globals.GlobalSettings.UserOptions.PrintResidentIDOnPinReport Then
             sName = _Resident.PhoneInterfaceResidentID & " : "
         End If
 

@@ -126,7 +126,7 @@ Public Class rptPositivePay
         If Not _Check Is Nothing Then
 
             _FinancialEntities = New FinancialEntityList
-            _FinancialEntities.DBFind(True, FinancialEntityList.DBFindEnum.GetByEntityID, _Check.PrimaryEntityID)
+            _FinancialEntities.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _Check.PrimaryEntityID)
             ' Expects the lookup by PrimaryEntityID to return at least one entity.
             _FinancialEntity = _FinancialEntities.Item(0)
 

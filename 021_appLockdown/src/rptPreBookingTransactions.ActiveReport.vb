@@ -59,7 +59,7 @@ Public Class rptPreBookingTransactions
         InitializeComponent()
 
         ' All users are loaded once so each row can look up its user's display name.
-        _Users.DBFind(UserList.DBFindEnum.All, Nothing)
+        _Users.DBFind(UserList.DBFindEnum.AllUsers, Nothing)
     End Sub
     Private WithEvents ReportHeader As ReportHeader
     Private WithEvents PageHeader As PageHeader
@@ -609,7 +609,7 @@ Public Class rptPreBookingTransactions
         If _Transaction IsNot Nothing Then
             ' Reserve additions are printed only for this bill type. Any other reserve addition is
             ' hidden and left out of the grand total and the row shading.
-            If _Transaction.Type <> Transaction.TransactionTypeConstants.tcAddReserve OrElse _Transaction.BillType = Transaction.BillTypeEnum.ftFTRCurBillCurDepOS Then
+            If _Transaction.Type <> Transaction.TransactionType.tcAddReserve OrElse _Transaction.BillType = Transaction.BillTypeEnum.ftFTRCurBillCurDepOS Then
 
                 Detail.Visible = True
 
@@ -630,7 +630,7 @@ Public Class rptPreBookingTransactions
                     txtComment.Text = "VOIDED: " & _Transaction.CommentOrig
                 End If
 
-                If _Transaction.Type <> Transaction.TransactionTypeConstants.tcAddReserve Then
+                If _Transaction.Type <> Transaction.TransactionType.tcAddReserve Then
                     lblAmount.Text = MoneyFormat(_Transaction.ClrAmount)
                     _GrandTotal += _Transaction.ClrAmount
                 Else

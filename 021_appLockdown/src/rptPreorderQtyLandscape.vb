@@ -36,9 +36,9 @@ Public Class rptPreorderQtyLandscape
 			' Site must be assigned before Invoices. Only this setter loads preorders, so a Site
 			' set later does not change which rows were loaded.
 			If Not IsNothing(_Site) Then
-				_InvoiceDetails.DBFind(False, PreorderList.DBFindEnum.FindBySiteID, _Site.EntityID)
+				_InvoiceDetails.DBFind(False, PreorderList.DBFindEnum.dbfPreordersBySite, _Site.EntityID)
 			Else
-				_InvoiceDetails.DBFind(False, PreorderList.DBFindEnum.GetAllPreorders, 0)
+				_InvoiceDetails.DBFind(False, PreorderList.DBFindEnum.AllUnposted, 0)
 			End If
 
 			' Sort1 carries each preorder's resident Location1, so the GetItemCount filters in

@@ -26,7 +26,7 @@ Partial Public Class rptProductSaleCommission
         FormatPageHeader(PageHeader)
 
         _InvoiceDetails.Clear()
-        _InvoiceDetails.DBFind(False, InvoiceDetailList.DBFindEnum.ListbyEntityIdAndDateA, SaleEntity.EntityID, 0, StartDate, EndDate, BankAccounts)
+        _InvoiceDetails.DBFind(False, InvoiceDetailList.DBFindEnum.BySalesEntity, SaleEntity.EntityID, 0, StartDate, EndDate, BankAccounts)
         If _InvoiceDetails.Count > 0 Then
             Dim iCustSite As Integer = _InvoiceDetails.Item(0).CustomerSiteID
             ' Prices come from the first invoice detail's customer site only, and every product on
@@ -82,7 +82,7 @@ Partial Public Class rptProductSaleCommission
         ' _Prices is loaded only when invoice details were found, so the Count check also keeps
         ' _Prices from being used before it is set.
         If _Product IsNot Nothing And _InvoiceDetails.Count > 0 Then  'if there is data to work with
-            Prc = _Prices.Find(ProductPriceList.FindEnum.ListByProductID, _Product.ProductID)
+            Prc = _Prices.Find(ProductPriceList.FindEnum.ByProductID, _Product.ProductID)
 
             lblCode.Text = _Product.OrderCode
             lblProduct.Text = _Product.ShortDescription

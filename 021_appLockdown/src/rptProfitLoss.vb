@@ -151,15 +151,15 @@ Public Class rptProfitLoss
         ' Both pools are cleared so that running the report again does not add the closings twice.
         _REAdjust.Clear()
         _UnrealREAdjust.Clear()
-        BankAccounts.DBFind(BankAccountList.DBFindEnum.ActiveFlag, 0, True)
-        CashDrawers.DBFind(CashDrawerList.DBFindEnum.ActiveFlag, 0, True)
-        SiteFunds.DBFind(True, FinancialEntityList.DBFindEnum.FinancialEntityType, 2)
-        Vendors.DBFind(True, FinancialEntityList.DBFindEnum.FinancialEntityType, 3)
-        CustomerSites.DBFind(True, FinancialEntityList.DBFindEnum.FinancialEntityType, 5)
-        Products.DBFind(True, ProductList.DBFindEnum.DBFindEnumAll, 0)
+        BankAccounts.DBFind(BankAccountList.DBFindEnum.All, 0, True)
+        CashDrawers.DBFind(CashDrawerList.DBFindEnum.AllActive, 0, True)
+        SiteFunds.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, 2)
+        Vendors.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, 3)
+        CustomerSites.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, 5)
+        Products.DBFind(True, ProductList.DBFindEnum.All, 0)
         If _bShowDetails Then
             AllEntities = New FinancialEntityList
-            AllEntities.DBFind(True, FinancialEntityList.DBFindEnum.DBFindEnumAll, 0)
+            AllEntities.DBFind(True, FinancialEntityList.DBFindEnum.All, 0)
         End If
         If _bUseSinceDate Then
             _AccountChanges.SinceDate = _SinceDate
@@ -260,7 +260,7 @@ Public Class rptProfitLoss
         Dim ChangedBalance As Long
 
         If _bUseStartDate Then
-            If _Account.Type = Account.AccountType.RevenueAccount Then
+            If _Account.Type = Account.AccountType.Income Then
                 ' This is the account's balance as of StartDate. For example, a balance of 1000
                 ' with 300 of changes since StartDate gives 700, and the row then shows 1000 - 700
                 ' = 300.
@@ -289,7 +289,7 @@ Public Class rptProfitLoss
                         End If
                     End If
                 End If
-            ElseIf _Account.Type = Account.AccountType.ExpenseAccount Then
+            ElseIf _Account.Type = Account.AccountType.Expense Then
                 ChangedBalance = _Account.Balance - _StartAcctChanges.GetBalanceChangeByID(_Account.AccountID, _Account.IsDebitBalance)
                 If ChangedBalance <> 0 Then
                     Balance -= ChangedBalance
@@ -315,7 +315,7 @@ Public Class rptProfitLoss
                         End If
                     End If
                 End If
-            ElseIf _Account.Type = Account.AccountType.EquityAccount Then
+            ElseIf _Account.Type = Account.AccountType.Equity Then
                 ' Only amounts already pooled are added here, so this row picks up only revenue
                 ' and expense rows that were enumerated before it.
                 If _Account.AccountNumber = 9000 Then
@@ -356,7 +356,7 @@ Public Class rptProfitLoss
         ' skipped. Returns False once the enumerator is exhausted.
         While _AccountEnumerator.MoveNext And Not bFound
             _Account = _AccountEnumerator.Current
-            If Not _Account.AccountNumber = 1999 And Not _Account.AccountNumber = 2999 And Not _Account.Type = Account.AccountType.Adjustment And Not _Account.Type = Account.AccountType.AccountTotal Then
+            If Not _Account.AccountNumber = 1999 And Not _Account.AccountNumber = 2999 And Not _Account.Type = Account.AccountType.CollectCommissary And Not _Account.Type = Account.AccountType.Inventory Then
                 bFound = True
                 Exit While
             End If
@@ -389,7 +389,7 @@ Public Class rptProfitLoss
                 ' The account header is hidden per group too, matching the setting applied in
                 ' ReportStart.
                 ghAccount.Visible = False
-                a = _Accounts.Find(_Account.AccountID)
+                a = _Accounts.Find(AccountList.FindEnum.ByID, _Account.AccountID)
 
 
             End If

@@ -207,7 +207,7 @@ Public Class rptReconcile
 		If Not Me._Transaction Is Nothing Then
 			' Checks show their number and payee. Other types leave the number blank and show the
 			' original comment.
-			If Me._Transaction.Type = TransactionTypeEnum.CD Then
+			If Me._Transaction.Type = Transaction.TransactionType.Check Then
 				Me.txtCheckNumber.Text = Me._Transaction.DisplayCheckNumber
 				Me.txtComment.Text = Me._Transaction.PayableTo
 			Else

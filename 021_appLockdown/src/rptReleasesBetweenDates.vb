@@ -1016,17 +1016,17 @@ Public Class rptReleasesBetweenDates
         If _ReleaseTransactionsChildren.Count > 0 Then
           For Each ChildTransaction In _ReleaseTransactionsChildren
             'this release transaction is a debit of a deposit transaction
-            If ChildTransaction.Type <> libLockdown.TransactionTypeEnum.ttBalanceTransactions Then
+            If ChildTransaction.Type <> libLockdown.Transaction.TransactionType.ttBalanceTransactions Then
               ' When more than one child carries a check number, the last one wins.
               If ChildTransaction.CheckNumber > 0 Then
                 lblCheckNo.Visible = True
                 lblCheckNo.Text = ChildTransaction.CheckNumber
               End If
-              If ChildTransaction.Type = libLockdown.TransactionTypeEnum.ttCashBalanceTransaction Then
+              If ChildTransaction.Type = libLockdown.Transaction.TransactionType.ttCashBalanceTransaction Then
                 lblCash.Value += ChildTransaction.WriteAmount
-              ElseIf ChildTransaction.Type = libLockdown.TransactionTypeEnum.ttCheckBalanceTransaction Then
+              ElseIf ChildTransaction.Type = libLockdown.Transaction.TransactionType.ttCheckBalanceTransaction Then
                 lblCheck.Value += ChildTransaction.WriteAmount
-              ElseIf ChildTransaction.Type = libLockdown.TransactionTypeEnum.ttDebitBalanceTransactions Then
+              ElseIf ChildTransaction.Type = libLockdown.Transaction.TransactionType.ttDebitBalanceTransactions Then
                 ' A debit child under a correction takes its money type from the parent
                 ' transaction or transactions. The child's own amount is added once for each
                 ' parent found.
@@ -1034,17 +1034,17 @@ Public Class rptReleasesBetweenDates
                   Dim ParentTransactions As libLockdown.TransactionList
                   Dim ParentTransaction As libLockdown.Transaction
                   ParentTransactions = New libLockdown.TransactionList
-                  ParentTransactions.DBFind(True, libLockdown.TransactionList.DBFindEnum.ftbd_TransactionID, _ReleaseTransaction.ParentTransactionID)
+                  ParentTransactions.DBFind(True, libLockdown.TransactionList.DBFindEnum.TransactionByID, _ReleaseTransaction.ParentTransactionID)
                   For Each ParentTransaction In ParentTransactions
-                    If ParentTransaction.Type = libLockdown.TransactionTypeEnum.ttCashBalanceTransaction Then
+                    If ParentTransaction.Type = libLockdown.Transaction.TransactionType.ttCashBalanceTransaction Then
                       lblCash.Value += ChildTransaction.WriteAmount
-                    ElseIf ParentTransaction.Type = libLockdown.TransactionTypeEnum.ttCheckBalanceTransaction Then
+                    ElseIf ParentTransaction.Type = libLockdown.Transaction.TransactionType.ttCheckBalanceTransaction Then
                       If ParentTransaction.CheckNumber > 0 Then
                         lblCheckNo.Visible = True
                         lblCheckNo.Text = ParentTransaction.CheckNumber
                       End If
                       lblCheck.Value += ChildTransaction.WriteAmount
-                    ElseIf ParentTransaction.Type = libLockdown.TransactionTypeEnum.ttDebitBalanceTransactions Then
+                    ElseIf ParentTransaction.Type = libLockdown.Transaction.TransactionType.ttDebitBalanceTransactions Then
                       If ParentTransaction.BillType = libLockdown.Transaction.BillTypeEnum.cdDebitCard Then
                         lblDebitCards.Value += ChildTransaction.WriteAmount
                       ElseIf Not ParentTransaction.BillType = libLockdown.Transaction.BillTypeEnum.Donation Then
@@ -1104,7 +1104,7 @@ Public Class rptReleasesBetweenDates
     If _ReleaseTransactionEnumerator.MoveNext Then
       _ReleaseTransaction = _ReleaseTransactionEnumerator.Current
       eArgs.EOF = False
-      If _ReleaseTransaction.Type = libLockdown.TransactionTypeEnum.ttReleaseTransaction Then
+      If _ReleaseTransaction.Type = libLockdown.Transaction.TransactionType.ResidentRelease Then
         _Resident = _Residents.Find(_ReleaseTransaction.PrimaryEntityID)
         ' The change readers start at this release's ID and posting date. Detail_Format subtracts
         ' the change they report from the current balance, to show the balance as it stood at

@@ -695,7 +695,7 @@ Public Class rptResDebt
                 lblReceipt.Text = _Transaction.TransactionID
                 ' Amount columns are filled only for property tax rows, but every shown row adds
                 ' to the totals below.
-                If _Transaction.Type = libLockdown.Transaction.LockTransactionType.PropertyTax Then
+                If _Transaction.Type = libLockdown.Transaction.TransactionType.PropertyTax Then
                     lblBillAmount.Text = modGeneral.MoneyFormat(_Transaction.WriteAmount)
                     lblBillClrAmount.Text = modGeneral.MoneyFormat(_Transaction.ClrAmount)
                 End If

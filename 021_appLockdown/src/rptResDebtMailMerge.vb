@@ -199,7 +199,7 @@ Public Class rptResDebtMailMerge
 
             ' Only resident charges are shown and counted. Other kinds of transaction are still
             ' fetched, but their rows are hidden.
-            If _Transaction.Type = TransactionTypes.ResCharge Then
+            If _Transaction.Type = Transaction.TransactionType.Bill Then
                 Detail.Visible = True
                 Dim IAmount As Integer
                 ' The outstanding part is what was written minus what has been cleared. For

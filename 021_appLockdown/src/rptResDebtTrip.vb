@@ -158,7 +158,7 @@ Public Class rptResDebtTrip
 		InitializeComponent()
 
 		' Add any initialization after the InitializeComponent() call.
-		If UserOptions.DebtExportFormat = 4 Then
+		If GlobalSettings.UserOptions.DebtExportFormat = 4 Then
 			Me.Label17.Text = "Pre-SDC Collection"
 			Me.Label14.Text = "SDC Amount"
 			Me.Label20.Text = "SDC Collected"
@@ -781,7 +781,7 @@ Public Class rptResDebtTrip
 		If _iPageNumber = 0 Then
 			Me.PageHeader.Visible = True
 		Else
-			Me.PageHeader.Visible = UserOptions.ShowReportHeaderFooter
+			Me.PageHeader.Visible = GlobalSettings.UserOptions.ShowReportHeaderFooter
 		End If
 		' The per-page title appears from the second page on, because the first page already shows
 		' the report header title.

@@ -112,14 +112,14 @@ Public Class rptResDebtWriteoff
             lblDate.Text = _Transaction.DatePosted.ToShortDateString
             txtComment.Text = _Transaction.DisplayComment
 
-            _Residents.DBFind(True, FinancialEntityList.DBFindEnum.penID, _Transaction.PrimaryEntityID)
-            If _Residents.Count > 0 AndAlso _Residents(0).EntityGroup = FinancialEntity.EntityGroupEnum.egResidents Then
+            _Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _Transaction.PrimaryEntityID)
+            If _Residents.Count > 0 AndAlso _Residents(0).EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then
                 ' If the primary entity is a resident, the fund check looks up that same ID.
                 ' Otherwise it uses the secondary entity ID. A row is printed only when this
                 ' lookup returns at least one entry.
-                _FundCheck.DBFind(True, FinancialEntityList.DBFindEnum.penID, _Transaction.PrimaryEntityID, True)
+                _FundCheck.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _Transaction.PrimaryEntityID, True)
             Else
-                _FundCheck.DBFind(True, FinancialEntityList.DBFindEnum.penID, _Transaction.SecEntityID, True)
+                _FundCheck.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _Transaction.SecEntityID, True)
             End If
 
             ' Rows that fail the fund check are hidden and left out of the grand total, so the
@@ -143,7 +143,7 @@ Public Class rptResDebtWriteoff
                 ' Write-off adjustments are negated on the row and in the total alike. For
                 ' example, a WriteAmount of 40 shows as MoneyFormat(-40) and lowers the total by
                 ' 40.
-                If _Transaction.Type = TransactionTypeEnum.tranWOAdj Then
+                If _Transaction.Type = Transaction.TransactionType.ResidentDebtWriteoffVoid Then
                     lblAmount.Text = MoneyFormat(-_Transaction.WriteAmount)
                     _TotalAmount -= _Transaction.WriteAmount
                 Else

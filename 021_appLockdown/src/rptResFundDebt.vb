@@ -589,7 +589,7 @@ Public Class rptResFundDebt
                 Me.lblReceipt.Text = _Transaction.TransactionID
                 ' Only Bill rows write their amounts into the two labels. The totals below
                 ' still add every shown row, whatever its type.
-                If _Transaction.Type = libLockdown.ClsConstants.MemberTransactionType.Bill Then
+                If _Transaction.Type = libLockdown.Transaction.TransactionType.Bill Then
                     Me.lblBillAmount.Text = modGeneral.MoneyFormat(_Transaction.WriteAmount)
                     Me.lblBillClrAmount.Text = modGeneral.MoneyFormat(_Transaction.ClrAmount)
                 End If

@@ -91,12 +91,12 @@ Public Class rptResTransList
             lblID.Text = _Resident.ResidentIDString
             txtName.Text = _Resident.Name
 
-            lblType.Text = _Transaction.DisplayTypeString(_Resident)
+            lblType.Text = _Transaction.DisplayType(_Resident)
 
             txtComment.Text = _Transaction.DisplayComment(_Resident.EntityID)
             lblAmount.Text = _Transaction.DisplayAdjustAmount(_Resident)
 
-            If (_Transaction.Type = libLockdown.clsTransactionType.SITE_TO_RESTRICTED) Then
+            If (_Transaction.Type = libLockdown.Transaction.TransactionType.SITE_TO_RESTRICTED) Then
                 Dim fund As Object
 
                 ' Site funds are searched before bond funds. If neither has the ID, the comment is

@@ -109,7 +109,7 @@ Public Class rptResTransextra
             ' is not seen by FetchData. The details are fetched in one query for the whole list,
             ' and Detail_Format looks them up by transaction ID.
             _TransactionEnumerator = _Transactions.GetEnumerator
-            _TransactionDetails.DBFind(_Transactions, TransactionDetailList.DBFindListEnum.FindByTransactionList)
+            _TransactionDetails.DBFind(_Transactions, TransactionDetailList.DBFindListEnum.ByTransactionID)
         End Set
     End Property
     Public Property ShowDebtColumn() As Boolean
@@ -882,9 +882,9 @@ Public Class rptResTransextra
                         End If
                     Else
                         If _Resident.PhotoFile.Length > 0 Then
-                            picResident.Image = New Bitmap(SharedDocument.GetDataByNameAndType(_Resident.PhotoFile, SharedDocument.FileTypes.Photo))
+                            picResident.Image = New Bitmap(SharedDocument.GetDataByNameAndType(_Resident.PhotoFile, SharedDocument.FileTypes.PhotoFolder))
                         Else
-                            picResident.Image = New Bitmap(SharedDocument.GetDataByNameAndType(_Resident.BookingID & ".jpg", SharedDocument.FileTypes.Photo))
+                            picResident.Image = New Bitmap(SharedDocument.GetDataByNameAndType(_Resident.BookingID & ".jpg", SharedDocument.FileTypes.PhotoFolder))
                         End If
                     End If
                 End If
@@ -909,12 +909,12 @@ Public Class rptResTransextra
                     ' And binds tighter than Or here. A bill row is hidden when it is a standard
                     ' or recurring bill whose primary entity is not this resident, or when it is
                     ' any court cost, fine, bond or restitution bill.
-                    If Not (_Transaction.PrimaryEntityID = _Resident.EntityID) And (_Transaction.Type = Transaction.TransactionType.Bill And (_Transaction.BillType = Transaction.BillTypeEnum.Standard Or _Transaction.BillType = Transaction.BillTypeEnum.Recurring)) Or (_Transaction.Type = Transaction.TransactionType.Bill AndAlso (_Transaction.BillType = Transaction.BillTypeEnum.CourtCost Or _Transaction.BillType = Transaction.BillTypeEnum.Fine Or _Transaction.BillType = Transaction.BillTypeEnum.Bond Or _Transaction.BillType = Transaction.BillTypeEnum.Restitution)) Then
+                    If Not (_Transaction.PrimaryEntityID = _Resident.EntityID) And (_Transaction.Type = Transaction.TransactionType.Bill And (_Transaction.BillType = Transaction.BillTypeEnum.SalesFees Or _Transaction.BillType = Transaction.BillTypeEnum.Recurring)) Or (_Transaction.Type = Transaction.TransactionType.Bill AndAlso (_Transaction.BillType = Transaction.BillTypeEnum.CourtCost Or _Transaction.BillType = Transaction.BillTypeEnum.Fine Or _Transaction.BillType = Transaction.BillTypeEnum.Bond Or _Transaction.BillType = Transaction.BillTypeEnum.Restitution)) Then
                         Detail.Visible = False
                     Else
                         Detail.Visible = True
                     End If
-                Case Transaction.TransactionType.Hold
+                Case Transaction.TransactionType.HeldFundsXFER
                     Detail.Visible = False
                 Case Transaction.TransactionType.Deposit
                     If _Transaction.AddType = Transaction.AddTypeEnum.Transfer Then
@@ -922,19 +922,19 @@ Public Class rptResTransextra
                     Else
                         Detail.Visible = True
                     End If
-                Case Transaction.TransactionType.DepositReversal
+                Case Transaction.TransactionType.DepositVoid
                     If _Transaction.AddType = Transaction.AddTypeEnum.Transfer Then
                         Detail.Visible = False
                     Else
                         Detail.Visible = True
                     End If
-                Case Transaction.TransactionType.BillPaymentReversal
+                Case Transaction.TransactionType.BillPaymentVoid
                     If _Transaction.BillType = Transaction.BillTypeEnum.CourtCost Or _Transaction.BillType = Transaction.BillTypeEnum.Fine Or _Transaction.BillType = Transaction.BillTypeEnum.Bond Or _Transaction.BillType = Transaction.BillTypeEnum.Restitution Then
                         Detail.Visible = False
                     Else
                         Detail.Visible = True
                     End If
-                Case Transaction.TransactionType.BillReversal
+                Case Transaction.TransactionType.BillVoid
                     If _Transaction.BillType = Transaction.BillTypeEnum.CourtCost Or _Transaction.BillType = Transaction.BillTypeEnum.Fine Or _Transaction.BillType = Transaction.BillTypeEnum.Bond Or _Transaction.BillType = Transaction.BillTypeEnum.Restitution Then
                         Detail.Visible = False
                     Else
@@ -950,18 +950,18 @@ Public Class rptResTransextra
             Select Case _Transaction.Type
                 Case Transaction.TransactionType.Fee
                     lblAmount.ForeColor = Color.Red
-                Case Transaction.TransactionType.Bill, Transaction.TransactionType.BillReversal, Transaction.TransactionType.DebtCollect, Transaction.TransactionType.DebtCollectReversal, Transaction.TransactionType.DebtTransfer, Transaction.TransactionType.DebtTransferReversal
+                Case Transaction.TransactionType.Bill, Transaction.TransactionType.BillVoid, Transaction.TransactionType.DebtCollect, Transaction.TransactionType.DebtCollectReversal, Transaction.TransactionType.ResidentDebtTransfer, Transaction.TransactionType.ResidentDebtTransferVoid
                     lblAmount.Text = ""
                     lblBillAmount.Text = modGeneral.MoneyFormat(_Transaction.WriteAmount)
                     lblBillClrAmount.Text = modGeneral.MoneyFormat(_Transaction.ClrAmount)
-                Case Transaction.TransactionType.Transfer, Transaction.TransactionType.ComboReversal, Transaction.TransactionType.Encumbrance, Transaction.TransactionType.EncumbranceReversal, Transaction.TransactionType.Lien, Transaction.TransactionType.LienReversal
+                Case Transaction.TransactionType.Transfer, Transaction.TransactionType.ComboTransactionVoid, Transaction.TransactionType.Encumbrance, Transaction.TransactionType.EncumbranceReversal, Transaction.TransactionType.Lien, Transaction.TransactionType.LienReversal
                     lblAmount.Text = ""
-                Case Transaction.TransactionType.Release
+                Case Transaction.TransactionType.ResidentRelease
                     lblAmount.Text = ""
                 Case Transaction.TransactionType.BillWriteOff
                     lblAmount.Text = ""
             End Select
-            Dim transDetail As TransactionDetail = _TransactionDetails.Find(TransactionDetailList.FindEnum.FindByTransactionID, _Transaction.TransactionID)
+            Dim transDetail As TransactionDetail = _TransactionDetails.Find(TransactionDetailList.FindEnum.ByTransactionID, _Transaction.TransactionID)
             txtComment.Text = _Transaction.DisplayComment(_Resident.EntityID)
             lblDate.Text = _Transaction.DatePosted.ToShortDateString
             If transDetail IsNot Nothing Then
@@ -978,7 +978,7 @@ Public Class rptResTransextra
                         Detail.Visible = False
                     Else
                         Dim invoices As New InvoiceList
-                        invoices.DBFind(InvoiceList.DBFindEnum.FindByInvoiceID, _Transaction.InvoiceID)
+                        invoices.DBFind(InvoiceList.DBFindEnum.ByInvoiceID, _Transaction.InvoiceID)
                         If invoices.Count > 0 AndAlso invoices(0).IsCollect Then
                             lblReceipt.Text = "*" & lblReceipt.Text
                         End If
@@ -986,7 +986,7 @@ Public Class rptResTransextra
                 Case Else
                     ' For adjustments, the resident's adjust amount is added back on top of the
                     ' rebuilt balance.
-                    If _Transaction.Type = Transaction.TransactionType.ComboAdjustment OrElse (_Transaction.Type = Transaction.TransactionType.Combo AndAlso _Transaction.ComboType = Transaction.ComboTypeEnum.Adjustment) Then
+                    If _Transaction.Type = Transaction.TransactionType.ComboAdjustment OrElse (_Transaction.Type = Transaction.TransactionType.ComboTransaction AndAlso _Transaction.ComboType = Transaction.ComboTypeEnum.Adjustment) Then
                         lblBalance.Text = modGeneral.MoneyFormat(BalanceAfter(_Transaction) + _Transaction.AdjustAmount(_Resident))
                     Else
                         lblBalance.Text = modGeneral.MoneyFormat(BalanceAfter(_Transaction))

@@ -964,9 +964,9 @@ Public Class rptResTransextraSavings
                         End If
                     Else
                         If Resident.PhotoFile.Length > 0 Then
-                            picResident.Image = New Bitmap(SharedDocument.GetDataByNameAndType(Resident.PhotoFile, SharedDocument.FileTypes.Resident))
+                            picResident.Image = New Bitmap(SharedDocument.GetDataByNameAndType(Resident.PhotoFile, SharedDocument.FileTypes.PhotoFolder))
                         Else
-                            picResident.Image = New Bitmap(SharedDocument.GetDataByNameAndType(Resident.BookingID & ".jpg", SharedDocument.FileTypes.Resident))
+                            picResident.Image = New Bitmap(SharedDocument.GetDataByNameAndType(Resident.BookingID & ".jpg", SharedDocument.FileTypes.PhotoFolder))
                         End If
                     End If
                 End If
@@ -1063,14 +1063,14 @@ Public Class rptResTransextraSavings
                     lblBillClrAmount.Text = MoneyFormat(_Transaction.ClrAmount)
                 Case Transaction.TransactionType.UnWithdraw, Transaction.TransactionType.UnWithdrawType2, Transaction.TransactionType.CloseCheck, Transaction.TransactionType.CloseCheck2, Transaction.TransactionType.UnEmpCheck, Transaction.TransactionType.UnEmpCheck2
                     lblAmount.Text = ""
-                Case Transaction.TransactionType.WriteCheck
+                Case Transaction.TransactionType.Check
                     lblAmount.Text = ""
             End Select
 
             txtComment.Text = _Transaction.DisplayComment(_Resident.EntityID)
             lblDate.Text = _Transaction.DatePosted.ToShortDateString
             Select Case _Transaction.Type
-                Case Transaction.TransactionType.BeginningBalance
+                Case Transaction.TransactionType.BalanceForward
                     lblMainBalance.Text = ""
                     lblManSavings.Text = ""
                     lblVolSavings.Text = ""
@@ -1093,15 +1093,15 @@ Public Class rptResTransextraSavings
             ' column, retitled in the page header, shows Gift savings.
             If Not GlobalSettings.UserOptions.ReplaceVolSavingsWithMedSavingsOnReports Then
                 lblManSavings.Text = _
-                MoneyFormat(BalanceAfter(_Transaction, ResidentBalanceType.ResidentBalanceTypeEnum.Man2Savings) + _
-                BalanceAfter(_Transaction, ResidentBalanceType.ResidentBalanceTypeEnum.GiftSavings))
+                MoneyFormat(BalanceAfter(_Transaction, ResidentBalanceType.ResidentBalanceTypeEnum.Savings) + _
+                BalanceAfter(_Transaction, ResidentBalanceType.ResidentBalanceTypeEnum.SavingsMedical))
                 lblVolSavings.Text = _
-                MoneyFormat(BalanceAfter(_Transaction, ResidentBalanceType.ResidentBalanceTypeEnum.VolunteerSavings))
+                MoneyFormat(BalanceAfter(_Transaction, ResidentBalanceType.ResidentBalanceTypeEnum.SavingsSecondary))
             ElseIf GlobalSettings.UserOptions.ReplaceVolSavingsWithMedSavingsOnReports Then
                 lblManSavings.Text =
-                MoneyFormat(BalanceAfter(_Transaction, ResidentBalanceType.ResidentBalanceTypeEnum.Man2Savings))
+                MoneyFormat(BalanceAfter(_Transaction, ResidentBalanceType.ResidentBalanceTypeEnum.Savings))
                 lblVolSavings.Text =
-                MoneyFormat(BalanceAfter(_Transaction, ResidentBalanceType.ResidentBalanceTypeEnum.GiftSavings))
+                MoneyFormat(BalanceAfter(_Transaction, ResidentBalanceType.ResidentBalanceTypeEnum.SavingsMedical))
             End If
 end2:
             ' Moving the comment into the bill-amount slot keeps the detail row aligned with the
@@ -1133,15 +1133,15 @@ end2:
         Dim AccountList As AccountList = _Resident.GetAccounts()
         Dim sWhere As String
         For Each acct In AccountList
-            If (acct.AccountNumber = AccountTypes.AccountTypeEnum.InmateCheckingMain AndAlso _
+            If (acct.AccountNumber = AccountList.AccountType.LIAB_RESIDENT_BALANCES AndAlso _
                 acct.SubAccountKey = SubAccountKey) Or acct.AccountNumber = _
-                AccountTypes.AccountTypeEnum.InmatePayroll Or _
-                    acct.AccountNumber = AccountTypes.AccountTypeEnum.InmateBankAccount Then
+                AccountList.AccountType.ASSET_RESIDENT_DEBT Or _
+                    acct.AccountNumber = AccountList.AccountType.LIAB_FUND_BALANCE Then
                 ' Matching main checking and bank-account balances form the base. Payroll balances
                 ' count only toward Main, as lOtherMainAccountBalance.
-                If (acct.AccountNumber = AccountTypes.AccountTypeEnum.InmateCheckingMain AndAlso _
+                If (acct.AccountNumber = AccountList.AccountType.LIAB_RESIDENT_BALANCES AndAlso _
                     acct.SubAccountKey = SubAccountKey) Or _
-                    acct.AccountNumber = AccountTypes.AccountTypeEnum.InmateBankAccount Then
+                    acct.AccountNumber = AccountList.AccountType.LIAB_FUND_BALANCE Then
                     lAdjustments += acct.Balance
                 ElseIf SubAccountKey = ResidentBalanceType.ResidentBalanceTypeEnum.Main Then
                     lOtherMainAccountBalance += acct.Balance
@@ -1160,8 +1160,8 @@ end2:
                         ' Only entries of the matching main checking subaccount move lBalance.
                         ' Payroll and bank-account entries go into lBankAdjustments, with the sign
                         ' reversed, and only when the Main balance is asked for.
-                        If (acct.AccountNumber = AccountTypes.AccountTypeEnum.InmateCheckingMain AndAlso _
-                            AccountList.Find(AccountList.FindEnum.JournalEntryID, je.AccountID).SubAccountKey = SubAccountKey) Then
+                        If (acct.AccountNumber = AccountList.AccountType.LIAB_RESIDENT_BALANCES AndAlso _
+                            AccountList.Find(AccountList.FindEnum.ByID, je.AccountID).SubAccountKey = SubAccountKey) Then
                             lBalance -= je.DBAmount
                             lBalance += je.CRAmount
                         ElseIf SubAccountKey = ResidentBalanceType.ResidentBalanceTypeEnum.Main Then

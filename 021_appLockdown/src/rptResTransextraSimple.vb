@@ -211,9 +211,9 @@ Public Class rptResTransextraSimple
                         End If
                     Else
                         If (_Resident.PhotoFile.Length > 0) Then
-                            picResident.Image = New Bitmap(SharedDocument.GetDataByNameAndType(_Resident.PhotoFile, SharedDocument.FileTypes.Image))
+                            picResident.Image = New Bitmap(SharedDocument.GetDataByNameAndType(_Resident.PhotoFile, SharedDocument.FileTypes.PhotoFolder))
                         Else ' This is for legacy residents that did not have a link to the photoid in the db
-                            picResident.Image = New Bitmap(SharedDocument.GetDataByNameAndType(_Resident.BookingID & ".jpg", SharedDocument.FileTypes.Image))
+                            picResident.Image = New Bitmap(SharedDocument.GetDataByNameAndType(_Resident.BookingID & ".jpg", SharedDocument.FileTypes.PhotoFolder))
                         End If
                     End If
                 End If
@@ -370,15 +370,15 @@ Public Class rptResTransextraSimple
         For Each Acct In Accts
             ' Only Spending, RegularAccount and JuvenileFund feed the running balance. Other
             ' account numbers are skipped, and so are their journal entries.
-            If Acct.AccountNumber = Account.AccountNumbers.Spending Or Acct.AccountNumber = Account.AccountNumbers.JuvenileFund Or Acct.AccountNumber = Account.AccountNumbers.RegularAccount Then
-                If Acct.AccountNumber = Account.AccountNumbers.Spending Or Acct.AccountNumber = Account.AccountNumbers.RegularAccount Then
+            If Acct.AccountNumber = AccountList.AccountType.LIAB_RESIDENT_BALANCES Or Acct.AccountNumber = AccountList.AccountType.ASSET_RESIDENT_DEBT Or Acct.AccountNumber = AccountList.AccountType.LIAB_FUND_BALANCE Then
+                If Acct.AccountNumber = AccountList.AccountType.LIAB_RESIDENT_BALANCES Or Acct.AccountNumber = AccountList.AccountType.LIAB_FUND_BALANCE Then
                     ' When SpecificBankAccounts is False, every account counts. Otherwise only
                     ' accounts whose bank account is in BankAccounts count.
-                    If Not (SpecificBankAccounts) OrElse BankAccounts.Find(BankAccountList.FindEnum.BankAccountID, Acct.BankAccountID) IsNot Nothing Then
+                    If Not (SpecificBankAccounts) OrElse BankAccounts.Find(BankAccountList.FindEnum.ByID, Acct.BankAccountID) IsNot Nothing Then
                         AddSpending += Acct.Balance
                     End If
                 Else
-                    If Not (SpecificBankAccounts) OrElse BankAccounts.Find(BankAccountList.FindEnum.BankAccountID, Acct.BankAccountID) IsNot Nothing Then
+                    If Not (SpecificBankAccounts) OrElse BankAccounts.Find(BankAccountList.FindEnum.ByID, Acct.BankAccountID) IsNot Nothing Then
                         MiscSpending += Acct.Balance
                     End If
                 End If
@@ -396,13 +396,13 @@ Public Class rptResTransextraSimple
                         ' On spending accounts, later credits are removed and later debits are
                         ' added back. Other accounts (the juvenile fund here) use the opposite
                         ' sign, so each Balance keeps its own direction.
-                        If Acct.AccountNumber = Account.AccountNumbers.Spending Then
-                            If Not (SpecificBankAccounts) OrElse BankAccounts.Find(BankAccountList.FindEnum.BankAccountID, Acct.BankAccountID) IsNot Nothing Then
+                        If Acct.AccountNumber = AccountList.AccountType.LIAB_RESIDENT_BALANCES Then
+                            If Not (SpecificBankAccounts) OrElse BankAccounts.Find(BankAccountList.FindEnum.ByID, Acct.BankAccountID) IsNot Nothing Then
                                 AddBalance -= jEntry.DBAmount
                                 AddBalance += jEntry.CRAmount
                             End If
                         Else
-                            If Not (SpecificBankAccounts) OrElse BankAccounts.Find(BankAccountList.FindEnum.BankAccountID, Acct.BankAccountID) IsNot Nothing Then
+                            If Not (SpecificBankAccounts) OrElse BankAccounts.Find(BankAccountList.FindEnum.ByID, Acct.BankAccountID) IsNot Nothing Then
                                 MiscBalance -= jEntry.CRAmount
                                 MiscBalance += jEntry.DBAmount
                             End If

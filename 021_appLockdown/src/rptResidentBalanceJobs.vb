@@ -666,14 +666,14 @@ Public Class rptResidentBalanceJobs
             Dim jobAssignmentList = New JobAssignmentsList()
             Dim jobAssign As JobAssignment
             Dim resJobList = New ResidentWorkerJobList()
-            jobAssignmentList.DBFind(True, JobAssignmentsList.DBFindEnum.dbResidentID, _Resident.EntityID, Globals.GlobalSettings.CurrentFacility.FacilityID)
+            jobAssignmentList.DBFind(True, JobAssignmentsList.DBFindEnum.AllByEntityIDFacilityID, _Resident.EntityID, Globals.GlobalSettings.CurrentFacility.FacilityID)
 
             ' _JobCount is the index of the job printed on this line. A resident with no
             ' assignments gets no visible line, and _MoveNext keeps its previous value so the next
             ' fetch moves on.
             If Not (_JobCount + 1 > jobAssignmentList.Count) Then
                 jobAssign = jobAssignmentList.Item(_JobCount)
-                resJobList.DBFind(True, ResidentWorkerJobList.DBFindEnum.dbJobID, jobAssign.JobID, 0)
+                resJobList.DBFind(True, ResidentWorkerJobList.DBFindEnum.ByJobID, jobAssign.JobID, 0)
                 Dim resJob As ResidentWorkerJob = resJobList.Item(0)
                 lblAmount.Text = resJob.Name
                 Me.Detail.Visible = True

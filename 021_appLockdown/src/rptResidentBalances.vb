@@ -328,14 +328,14 @@ Partial Public Class rptResidentBalances
                 Me.lblSecondaryAmount.Visible = True
                 Me.lblTotalAmountSavings.Visible = True
                 ' The header texts set here must match the column mapping in Detail_Format.
-                If UserOptions.VoluntarySavingsEnabled("") = True Then
+                If GlobalSettings.UserOptions.VoluntarySavingsEnabled("") = True Then
                     Me.lblMainHDR.Visible = True
                     Me.lblMain.Visible = True
                     Me.lblMainTTL.Visible = True
-                    If Not UserOptions.ReplaceVolSavingsWithMedSavingsOnReports("") Then
+                    If Not GlobalSettings.UserOptions.ReplaceVolSavingsWithMedSavingsOnReports("") Then
                         Me.lblAmountHeader.Text = "Vol Savings"
                     Else
-                        If UserOptions.ReplaceVolSavingsWithMedSavingsOnReports("") Then
+                        If GlobalSettings.UserOptions.ReplaceVolSavingsWithMedSavingsOnReports("") Then
                             Me.lblAmountHeader.Text = "Med Savings"
                         End If
                     End If
@@ -468,7 +468,7 @@ Partial Public Class rptResidentBalances
         If Me._iPageNumber = 0 Then
             Me.PageHeader.Visible = True
         Else
-            Me.PageHeader.Visible = UserOptions.ShowReportHeaderFooter("")
+            Me.PageHeader.Visible = GlobalSettings.UserOptions.ShowReportHeaderFooter("")
         End If
 
         If Me._iPageNumber = 0 Then
@@ -478,7 +478,7 @@ Partial Public Class rptResidentBalances
             ' of the section. Later pages put it at 0.375, below that title.
             Me.txtSubTitle.Location = New PointF(0.5, 0.063)
         Else
-            If UserOptions.ShowSubheaderOnPage2PlusOfReports("") And _iPageNumber > 0 Then
+            If GlobalSettings.UserOptions.ShowSubheaderOnPage2PlusOfReports("") And _iPageNumber > 0 Then
                 Me.txtSubTitle.Visible = True
                 Me.lblTitlePerPage.Visible = True
                 Me.txtSubTitle.Location = New PointF(0.5, 0.375)
@@ -649,21 +649,21 @@ Partial Public Class rptResidentBalances
                             iIndigentAcctBalance += lCurrentAmount
                         Case 2
                             iCourtOrderedAcctBalance += lCurrentAmount
-                            If UserOptions.IndigentBalanceIncludeMandatorySavings("") Then
+                            If GlobalSettings.UserOptions.IndigentBalanceIncludeMandatorySavings("") Then
                                 iIndigentAcctBalance += lCurrentAmount
                             End If
                         Case 5
                             iSavingsAcctBalance += lCurrentAmount
-                            If UserOptions.IndigentBalanceIncludeVoluntarySavings("") Then
+                            If GlobalSettings.UserOptions.IndigentBalanceIncludeVoluntarySavings("") Then
                                 iIndigentAcctBalance += lCurrentAmount
                             End If
                         Case 6
                             ' Key 6 is summed with key 2 or key 5, following the same option that
                             ' sets the "Med Savings" header.
-                            If Not UserOptions.ReplaceVolSavingsWithMedSavingsOnReports("") Then
+                            If Not GlobalSettings.UserOptions.ReplaceVolSavingsWithMedSavingsOnReports("") Then
                                 iCourtOrderedAcctBalance += lCurrentAmount
                             Else
-                                If UserOptions.ReplaceVolSavingsWithMedSavingsOnReports("") Then
+                                If GlobalSettings.UserOptions.ReplaceVolSavingsWithMedSavingsOnReports("") Then
                                     iSavingsAcctBalance += lCurrentAmount
                                 End If
                             End If
@@ -712,7 +712,7 @@ Partial Public Class rptResidentBalances
                 Dim bIsZeroBalance As Boolean = False
                 If Detail.Visible Then
                     If _SavingsRpt Then
-                        If UserOptions.VoluntarySavingsEnabled("") = True Then
+                        If GlobalSettings.UserOptions.VoluntarySavingsEnabled("") = True Then
                             Me.lblMain.Text = MoneyFormat(iMainAcctBalance)
                             lblAmount.Text = MoneyFormat(iSavingsAcctBalance)
                             lblSecondaryAmount.Text = MoneyFormat(iCourtOrderedAcctBalance)

@@ -985,7 +985,7 @@ Public Class rptResidentBalancesDOC
                 ' The historic branch looks up an Integer key. A Hashtable matches boxed keys by
                 ' type as well as value, so the keys must be stored as Integer for these lookups
                 ' to hit.
-                If _ResidentHash(CInt(_Resident.EntityID)) = Transaction.TransactionType.WriteOffAccount Or _ResidentHash(CInt(_Resident.EntityID)) = Transaction.TransactionType.CloseAccount Then
+                If _ResidentHash(CInt(_Resident.EntityID)) = Transaction.TransactionType.WriteOffAccount Or _ResidentHash(CInt(_Resident.EntityID)) = Transaction.TransactionType.CloseEntity Then
 
                     Detail.Visible = True
                     lblClosed.Visible = False
@@ -994,7 +994,7 @@ Public Class rptResidentBalancesDOC
 
                     ' A value of WriteOffAccount + 2000 or CloseAccount - 2000 shows the row with
                     ' the closed marker. Any other value hides the row.
-                    If _ResidentHash(CInt(_Resident.EntityID)) = Transaction.TransactionType.WriteOffAccount + 2000 Or _ResidentHash(CInt(_Resident.EntityID)) = Transaction.TransactionType.CloseAccount - 2000 Then
+                    If _ResidentHash(CInt(_Resident.EntityID)) = Transaction.TransactionType.WriteOffAccount + 2000 Or _ResidentHash(CInt(_Resident.EntityID)) = Transaction.TransactionType.CloseEntity - 2000 Then
 
                         Detail.Visible = True
                         lblClosed.Visible = True
@@ -1012,7 +1012,7 @@ Public Class rptResidentBalancesDOC
 
                 ' This lookup uses EntityID as it is, so the hash keys must have EntityID's own
                 ' type. A written-off or closed resident is hidden here but still marked closed.
-                If _ResidentHash(_Resident.EntityID) = Transaction.TransactionType.WriteOffAccount Or _ResidentHash(_Resident.EntityID) = Transaction.TransactionType.CloseAccount Then
+                If _ResidentHash(_Resident.EntityID) = Transaction.TransactionType.WriteOffAccount Or _ResidentHash(_Resident.EntityID) = Transaction.TransactionType.CloseEntity Then
 
                     Detail.Visible = False
                     lblClosed.Visible = True
@@ -1134,15 +1134,15 @@ Public Class rptResidentBalancesDOC
 
             Select Case account.SubAccountKey
 
-                Case AccountType.Account.MedicaidSavings
+                Case ResidentBalanceType.ResidentBalanceTypeEnum.SavingsMedical
 
                     tmpMedSavings += tmp
 
-                Case AccountType.Account.Secondary
+                Case ResidentBalanceType.ResidentBalanceTypeEnum.SavingsSecondary
 
                     tmpSecondary += tmp
 
-                Case AccountType.Account.Savings
+                Case ResidentBalanceType.ResidentBalanceTypeEnum.Savings
 
                     ' The option decides the column for Savings accounts. When it is off they join
                     ' the secondary sum; when it is on they join the vol savings sum.
@@ -1156,11 +1156,11 @@ Public Class rptResidentBalancesDOC
 
                     End If
 
-                Case AccountType.Account.Main
+                Case ResidentBalanceType.ResidentBalanceTypeEnum.Main
 
                     tmpMain += tmp
 
-                Case AccountType.Account.Benefits
+                Case ResidentBalanceType.ResidentBalanceTypeEnum.SavingsSecondary
 
                     tmpVolSavings += tmp
 

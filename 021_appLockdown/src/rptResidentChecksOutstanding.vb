@@ -62,8 +62,8 @@ Public Class rptResidentChecksOutstanding
                     i = i + 1
                     If i = 500 Then
                         sIDs.Append(")")
-                        _Residents.DBFind(False, FinancialEntityList.DBFindEnum.ResidentsByID, sIDs.ToString)
-                        _Contacts.DBFind(False, ContactList.DBFindEnum.FinEntID, sIDs.ToString)
+                        _Residents.DBFind(False, FinancialEntityList.DBFindEnum.EntityIDList, sIDs.ToString)
+                        _Contacts.DBFind(False, ContactList.DBFindEnum.EntityIDList, sIDs.ToString)
                         sIDs = New System.Text.StringBuilder
                         i = 0
                     End If
@@ -74,8 +74,8 @@ Public Class rptResidentChecksOutstanding
             ' the list is empty, no extra lookup is made.
             If i <> 0 Then
                 sIDs.Append(")")
-                _Residents.DBFind(False, FinancialEntityList.DBFindEnum.ResidentsByID, sIDs.ToString)
-                _Contacts.DBFind(False, ContactList.DBFindEnum.FinEntID, sIDs.ToString)
+                _Residents.DBFind(False, FinancialEntityList.DBFindEnum.EntityIDList, sIDs.ToString)
+                _Contacts.DBFind(False, ContactList.DBFindEnum.EntityIDList, sIDs.ToString)
             End If
         End Set
         Get
@@ -907,7 +907,7 @@ Public Class rptResidentChecksOutstanding
         ' Every printed transaction's PrimaryEntityID must be among the residents loaded by the
         ' Transactions setter.
         fe = _Residents.Find(_Transaction.PrimaryEntityID)
-        tContact = _Contacts.Find(ContactList.FindEnum.FinEntID, fe.EntityID)
+        tContact = _Contacts.Find(ContactList.FindEnum.ByEntityID, fe.EntityID)
 
         lblDate.Text = _Transaction.DatePosted.ToShortDateString
 
@@ -923,7 +923,7 @@ Public Class rptResidentChecksOutstanding
         End If
 
         ' An ID is shown only for a resident whose subgroup is Head.
-        If fe.EntityGroup = FinancialEntity.EntityGroupEnum.Residents And fe.ResidentSubGroup = FinancialEntity.ResidentSubGroups.Head Then
+        If fe.EntityGroup = FinancialEntity.EntityGroupEnum.Resident And fe.ResidentSubGroup = FinancialEntity.ResidentSubGroups.None Then
             lblID.Text = fe.ResidentIDString
         Else
             lblID.Text = ""

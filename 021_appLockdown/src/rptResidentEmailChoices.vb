@@ -75,7 +75,7 @@ Public Class rptResidentEmailChoices
     Private Sub Detail_Format(sender As Object, e As EventArgs) Handles Detail.Format
         If Choices.Count > _iIndex Then
             Dim Entity As FinancialEntity = New FinancialEntity()
-            Entity = Residents.Find(FinancialEntityList.FindEnum.EntityGUID, Choices(_iIndex).ResidentGUID)
+            Entity = Residents.Find(FinancialEntityList.FindEnum.ByGUID, Choices(_iIndex).ResidentGUID)
 
             If Entity IsNot Nothing Then
                 lblResidentName.Text = Entity.DisplayName

@@ -800,7 +800,7 @@ Public Class rptResidentInvoiceTaxTotal
         Else
             If _InvoiceEnumerator.MoveNext Then
                 _Invoice = _InvoiceEnumerator.Current
-                _CustomerResidents.DBFind(True, CustomerEntityList.DBFindEnum.ByInvoiceID, _Invoice.TransactionID)
+                _CustomerResidents.DBFind(True, CustomerEntityList.DBFindEnum.ByTransactionID, _Invoice.TransactionID)
                 _CustomerResidentEnumerator = _CustomerResidents.GetEnumerator()
                 If _CustomerResidentEnumerator.MoveNext() Then
                     _CustomerResident = _CustomerResidentEnumerator.Current
@@ -816,9 +816,9 @@ Public Class rptResidentInvoiceTaxTotal
         If _Invoice IsNot Nothing Then
             ' Detail lines with a nonzero cost are preferred. If there are none, all lines of the
             ' invoice are used instead, so an invoice with only zero-cost lines still appears.
-            _Details.DBFind(True, InventoryDetailList.DBFindEnum.ByInvoiceIDCostNotZero, _Invoice.TransactionID)
+            _Details.DBFind(True, InventoryDetailList.DBFindEnum.ResidentSaleDetailsByTransactionID, _Invoice.TransactionID)
             If _Details.Count < 1 Then
-                _Details.DBFind(True, InventoryDetailList.DBFindEnum.ByInvoiceID, _Invoice.TransactionID)
+                _Details.DBFind(True, InventoryDetailList.DBFindEnum.ByTransactionID, _Invoice.TransactionID)
             End If
         End If
 

@@ -102,7 +102,7 @@ Public Class rptResidentMerges
                 ' A MergeEntityID of zero or less means no merge, so the row keeps its own name
                 ' and shows no merge ID or closed mark.
                 If .MergeEntityID > 0 Then
-                    _tmpResidents.DBFind(True, FinancialEntityList.DBFindEnum.fbeID, .MergeEntityID)
+                    _tmpResidents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, .MergeEntityID)
                     If _tmpResidents.Count > 0 Then
 
                     With _tmpResidents(0)

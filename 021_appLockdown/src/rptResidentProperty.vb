@@ -389,9 +389,9 @@ Public Class rptResidentProperty
 
         ' Residents, users and property groups are loaded once here. Every row resolves its IDs
         ' against these lists as they stood at construction.
-        _Residents.DBFind(True, FinancialEntityList.DBFindEnum.byStatus, FinancialEntity.EntityGroupEnum.Resident)
-        _Users.DBFind(UserList.DBFindEnum.byAll, 0)
-        _PropertyGroups.DBFind(PropertyGroupList.DBFindEnum.byAll, 0)
+        _Residents.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident)
+        _Users.DBFind(UserList.DBFindEnum.AllUsers, 0)
+        _PropertyGroups.DBFind(PropertyGroupList.DBFindEnum.All, 0)
         ' Registers the unbound field that FetchData fills and GroupHeader1 groups on. The name
         ' must match the DataField "Date".
         MyBase.Fields.Add("Date")
@@ -1645,7 +1645,7 @@ Public Class rptResidentProperty
 
                 'It will also check to see if this is a release from the phone card group.  If so, it won't display it.
                 Dim MyGroup As New PropertyGroupList
-                MyGroup.DBFind(PropertyGroupList.DBFindEnum.byGroupID, _ResidentProperty.PropertyGroupID)
+                MyGroup.DBFind(PropertyGroupList.DBFindEnum.ByID, _ResidentProperty.PropertyGroupID)
 
                 If MyGroup.Count > 0 Then
                     If MyGroup(0).GroupName.Trim = GlobalSettings.UserOptions.PhoneCardGroup("").Trim Then
@@ -1664,7 +1664,7 @@ Public Class rptResidentProperty
 
                 'It will also check to see if this is a release from the phone card group.  If so, it won't display it.
                 Dim MyGroup As New PropertyGroupList
-                MyGroup.DBFind(PropertyGroupList.DBFindEnum.byGroupID, _ResidentProperty.PropertyGroupID)
+                MyGroup.DBFind(PropertyGroupList.DBFindEnum.ByID, _ResidentProperty.PropertyGroupID)
 
                 If MyGroup.Count > 0 Then
                     If MyGroup(0).GroupName.Trim = GlobalSettings.UserOptions.PhoneCardGroup("").Trim Then
@@ -1781,4 +1781,24 @@ Public Class rptResidentProperty
         End If
 
     End Sub
+    ''' <summary>
+    ''' Loads the signature saved by frmSignature as "&lt;guid&gt;.dat": from the shared signature
+    ''' folder (serialized text) when shared folders are on, else from the document store.
+    ''' SignatureDate gets the time it was saved; with no signature it is left as passed and
+    ''' Nothing is returned.
+    ''' </summary>
+    Private Function LoadSignatureImage(ByVal SignatureGUID As Guid, ByRef SignatureDate As Date) As Image
+        Dim FileName As String = SignatureGUID.ToString() & ".dat"
+        If Globals.GlobalSettings.StationConfig.AllowSharedFolders Then
+            Dim SignatureFile As New IO.FileInfo(IO.Path.Combine(Globals.GlobalSettings.StationConfig.SharedSignatureFolder, FileName))
+            If Not SignatureFile.Exists Then Return Nothing
+            SignatureDate = SignatureFile.LastWriteTime
+            Return CType(rptTransReceipt.DeserializeBase64(IO.File.ReadAllText(SignatureFile.FullName)), Image)
+        End If
+        Dim Documents As New SharedDocumentList
+        Documents.DBFindByNameAndType(FileName, SharedDocument.FileTypes.Signature)
+        If Documents.Count = 0 Then Return Nothing
+        SignatureDate = Documents.Item(0).LastUpdated.ToLocalTime()
+        Return Image.FromStream(Documents.Item(0).Data)
+    End Function
 End Class

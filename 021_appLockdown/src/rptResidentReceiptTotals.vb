@@ -178,7 +178,7 @@ Public Class rptResidentReceiptTotals
         ' The threshold is inclusive, so a resident exactly at ReportAmount is listed.
         If _ResidentReceiptAmount >= _ReportAmount Then
 
-            If _Resident.EntityGroup = FinancialEntity.EntityGroupEnum.PrimaryMember Then
+            If _Resident.EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then
                 Detail.Visible = True
                 lblID.Text = _Resident.ResidentIDString
                 lblName.Text = _Resident.Name
@@ -216,8 +216,8 @@ Public Class rptResidentReceiptTotals
             ' Receipts are built up in a fixed order: cash received, minus adjustments, plus hold
             ' releases, debit cards and, if chosen, fund credits. For example, 5000 received, 1200
             ' adjusted, 300 released and 500 by card gives 4600.
-            _ResidentReceiptAmount = _Adds.SumClearAmountByEntityID(TransactionList.SumEnum.CashReceipts, CInt(_Resident.EntityID), _StartDate, _EndDate)
-            _ResidentReceiptAmount -= _TransactionsInRange.SumClearAmountByEntityID(TransactionList.SumEnum.CashAdjustments, CInt(_Resident.EntityID), _StartDate, _EndDate, _Adds)
+            _ResidentReceiptAmount = _Adds.SumClearAmountByEntityID(TransactionList.SumEnum.MoneyReceipts, CInt(_Resident.EntityID), _StartDate, _EndDate)
+            _ResidentReceiptAmount -= _TransactionsInRange.SumClearAmountByEntityID(TransactionList.SumEnum.HeldAdds, CInt(_Resident.EntityID), _StartDate, _EndDate, _Adds)
 
             ' release and hold amounts
             If GlobalSettings.UserOptions.EnableHoldInterface Then
@@ -225,16 +225,16 @@ Public Class rptResidentReceiptTotals
                 ' the sum is skipped and adds nothing.
                 _HoldReleases.ActivateFilter("PrimaryEntityID = " & CStr(_Resident.EntityID))
                 If _HoldReleases.Count > 0 Then
-                    _ResidentReceiptAmount += _HoldReleases.SumClearAmountByEntityID(TransactionList.SumEnum.Holds, CInt(_Resident.EntityID), _StartDate, _EndDate)
+                    _ResidentReceiptAmount += _HoldReleases.SumClearAmountByEntityID(TransactionList.SumEnum.HoldReleasesAsMoneyReceipts, CInt(_Resident.EntityID), _StartDate, _EndDate)
                 End If
             End If
 
             ' debit card amounts
-            _ResidentReceiptAmount += _TransactionsInRange.SumClearAmountByEntityID(TransactionList.SumEnum.DebitCards, CInt(_Resident.EntityID), _StartDate, _EndDate)
+            _ResidentReceiptAmount += _TransactionsInRange.SumClearAmountByEntityID(TransactionList.SumEnum.GiftCards, CInt(_Resident.EntityID), _StartDate, _EndDate)
 
             ' Fund Credits
             If IncludeFunds Then
-                _ResidentReceiptAmount += _FundCredits.SumClearAmountByEntityID(TransactionList.SumEnum.Funds, CInt(_Resident.EntityID), _StartDate, _EndDate)
+                _ResidentReceiptAmount += _FundCredits.SumClearAmountByEntityID(TransactionList.SumEnum.FundCreditsExcludeGCs, CInt(_Resident.EntityID), _StartDate, _EndDate)
 
             End If
         Else

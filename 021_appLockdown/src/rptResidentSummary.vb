@@ -139,7 +139,7 @@ Public Class rptResidentSummary
             If (BankAccountID = 0) Then
                 Globals.GlobalSettings.BankAccounts.CopyInto(_BankAccounts.BaseDataset, "", DataViewRowState.CurrentRows)
             Else
-                _BankAccounts.DBFind(BankAccountList.DBFindEnum.dbfAccountID, CType(_BankAccountID, Object))
+                _BankAccounts.DBFind(BankAccountList.DBFindEnum.ByID, CType(_BankAccountID, Object))
             End If
 
         End Set
@@ -932,8 +932,8 @@ Public Class rptResidentSummary
         _StartAcctChanges.LoadChangesByAccountNumber(Globals.GlobalSettings.Database)
 
         '   Load resident accounts
-        _Funds.DBFind(True, FinancialEntityList.DBFindEnum.dbfEntityGroupID, CType(FinancialEntity.EntityGroupEnum.Resident, Object))
-        _Funds.DBFind(False, FinancialEntityList.DBFindEnum.dbfMultiCriteriaOR, CType(FinancialEntity.EntityGroupEnum.Resident, Object), CType(FinancialEntity.FundSubGroups.ResidentTrust, Object))
+        _Funds.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, CType(FinancialEntity.EntityGroupEnum.Resident, Object))
+        _Funds.DBFind(False, FinancialEntityList.DBFindEnum.EntityGroupAndSubGroup, CType(FinancialEntity.EntityGroupEnum.Resident, Object), CType(FinancialEntity.FundSubGroups.None, Object))
 
     End Sub
 

@@ -72,7 +72,7 @@ Public Class rptScheduledPayments
             _ResidentEnumerator = _Residents.GetEnumerator
             ' Loads every plan once, ordered by entity. FetchData then narrows this same list per
             ' resident instead of querying again.
-            _AutoTransactions.DBFind(AutoTransactionList.DBFindEnum.dbOrderByEntityID, 0)
+            _AutoTransactions.DBFind(AutoTransactionList.DBFindEnum.All, 0)
             _AutoTransactions.ActivateFilter("IsActive=1", "", DataViewRowState.CurrentRows)
         End Set
     End Property
@@ -846,7 +846,7 @@ Public Class rptScheduledPayments
             If _AutoTransaction IsNot Nothing Then
                 ' FetchData only stops on a plan with a first payment, so _Transaction is set
                 ' here. The fund list is assumed to be non-empty.
-                Fund.DBFind(True, FinancialEntityList.DBFindEnum.dbEntityID, _Transaction.SecEntityID)
+                Fund.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _Transaction.SecEntityID)
                 Dim thisFund As FinancialEntity = Fund.Item(0)
                 Me.Scheduled_PaymentHDR = True
                 Me.lblFund.Text = thisFund.DisplayName

@@ -56,19 +56,19 @@ Public Class rptSettlement
          ' _SweepTransaction as their loop variable.
          _SettlementTransaction = Value
          'this is for paying off credit accounts.  This gets the debit transaction.
-         If _SweepTransaction.Type = Transaction.TransactionType.CreditSettlementReceipt Then
+         If _SweepTransaction.Type = libLockdown.Transaction.TransactionType.CreditSettlementReceipt Then
             _SettlementRcpt = True
          End If
          ' Only the direct children of the transaction passed in are loaded here; the loop below
          ' may replace this list.
-         _SweepTransactions.DBFind(True, TransactionList.DBFindEnum.ParentTransactionId, _
+         _SweepTransactions.DBFind(True, TransactionList.DBFindEnum.ChildTransactions, _
           _SweepTransaction.TransactionID)
          If Not _SettlementRcpt Then
             ' Except for a settlement receipt, the list is reloaded with the children of the first
             ' DebitCredit child, so the report works one level further down.
             For Each _SweepTransaction In _SweepTransactions
-               If _SweepTransaction.Type = Transaction.TransactionType.DebitCredit Then
-                  _SweepTransactions.DBFind(True, TransactionList.DBFindEnum.ParentTransactionId, _
+               If _SweepTransaction.Type = libLockdown.Transaction.TransactionType.DebitCredit Then
+                  _SweepTransactions.DBFind(True, TransactionList.DBFindEnum.ChildTransactions, _
                        _SweepTransaction.TransactionID)
                   Exit For
                End If
@@ -78,7 +78,7 @@ Public Class rptSettlement
          ' per sweep transaction to the rows already loaded.
          _Residents.Clear()
          For Each _SweepTransaction In _SweepTransactions
-            _Residents.DBFind(False, FinancialEntityList.DBFindEnum.RowID, _
+            _Residents.DBFind(False, FinancialEntityList.DBFindEnum.EntityID, _
              _SweepTransaction.PrimaryEntityID)
          Next
          ' Residents print in ascending SSNString order. The enumerator must be taken after the
@@ -100,32 +100,32 @@ Public Class rptSettlement
 
       Dim _FromTransaction As Transaction = Nothing
       Dim _TransactionList As New TransactionList
-      _ToTransactionDetails.DBFind(True, TransactionDetailList.DBFindEnum.TransactionID, _
+      _ToTransactionDetails.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, _
        _SettlementTransaction.TransactionID)
       ' When the settlement transaction has no details of its own, the details and the source
       ' transaction are taken from its OrigTransactionID instead.
       If _ToTransactionDetails.Count = 0 Then
-         _ToTransactionDetails.DBFind(True, TransactionDetailList.DBFindEnum.TransactionID, _
+         _ToTransactionDetails.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, _
              _SettlementTransaction.OrigTransactionID)
          _blnOrig = True
       End If
       _ToTransactionDetail = _ToTransactionDetails.Item(0)
       If _blnOrig Then
-         _TransactionList.DBFind(True, TransactionList.DBFindEnum.OrigTransactionID, _
+         _TransactionList.DBFind(True, TransactionList.DBFindEnum.TransactionByID, _
           _SettlementTransaction.OrigTransactionID)
          _FromTransaction = _TransactionList.Item(0)
       End If
 
 
       If _blnOrig Then
-         _BankAccounts.DBFind(True, BankAccountList.DBFindEnum.RowID, _
+         _BankAccounts.DBFind(True, BankAccountList.DBFindEnum.ByID, _
           _FromTransaction.BankAccountID, True)
       Else
-         _BankAccounts.DBFind(True, BankAccountList.DBFindEnum.RowID, _
+         _BankAccounts.DBFind(True, BankAccountList.DBFindEnum.ByID, _
           _SettlementTransaction.BankAccountID, True)
       End If
       ' The target account is appended after the source, so Item(0) is "From" and Item(1) is "To".
-      _BankAccounts.DBFind(False, BankAccountList.DBFindEnum.RowID, _
+      _BankAccounts.DBFind(False, BankAccountList.DBFindEnum.ByID, _
        _ToTransactionDetail.TargetBankAccountID, True)
 
       lblTitle.Text = _sTitle
@@ -162,31 +162,31 @@ Public Class rptSettlement
          _SweepTransactions.ActivateFilter("PrimaryEntityID = " & _Resident.EntityID, "", DataViewRowState.CurrentRows)
          'for each transaction for this resident, find opening collected transactions
          For Each _SweepTransaction In _SweepTransactions
-            _SweepTransactionDetails.DBFind(True, TransactionList.DBFindEnum.ParentTransactionId, _
+            _SweepTransactionDetails.DBFind(True, TransactionList.DBFindEnum.ChildTransactions, _
              _SweepTransaction.TransactionID)
             For Each _tempSweepTransaction In _SweepTransactionDetails
                'if this is an opening collected, add amount to savings or voluntary savings
-               If _tempSweepTransaction.Type = Transaction.TransactionType.OpeningCollected Then
+               If _tempSweepTransaction.Type = libLockdown.Transaction.TransactionType.OpeningCollected Then
                   Dim _AccountSavingsTransactions As New TransactionList
-                  _AccountSavingsTransactions.DBFind(True, TransactionList.DBFindEnum.ParentTransactionId, _
+                  _AccountSavingsTransactions.DBFind(True, TransactionList.DBFindEnum.ChildTransactions, _
                    _tempSweepTransaction.TransactionID)
                   For Each _AccountSavingsTransaction As Transaction In _AccountSavingsTransactions
-                     If _AccountSavingsTransaction.BillType = Transaction.BillTypeEnum.Savings Then
+                     If _AccountSavingsTransaction.BillType = libLockdown.Transaction.BillTypeEnum.SavingsMain Then
                         _TotalSavingsLocal += _tempSweepTransaction.ClrAmount
                      Else
                         _TotalVolSavingsLocal += _tempSweepTransaction.ClrAmount
                      End If
                   Next
-               ElseIf _tempSweepTransaction.Type = Transaction.TransactionType.Fee Or _
-                _tempSweepTransaction.Type = Transaction.TransactionType.ManualAdjustment Then
+               ElseIf _tempSweepTransaction.Type = libLockdown.Transaction.TransactionType.Fee Or _
+                _tempSweepTransaction.Type = libLockdown.Transaction.TransactionType.ManualAdjustment Then
                   Dim _feeTransaction As New TransactionList
-                  If _tempSweepTransaction.Type = Transaction.TransactionType.Fee Then
-                     _feeTransaction.DBFind(True, TransactionList.DBFindEnum.ParentTransactionId, _
+                  If _tempSweepTransaction.Type = libLockdown.Transaction.TransactionType.Fee Then
+                     _feeTransaction.DBFind(True, TransactionList.DBFindEnum.ChildTransactions, _
                         _tempSweepTransaction.TransactionID)
                   End If
                   If _feeTransaction.Count > 0 Then
                      Dim _feeJournal As New JournalList
-                     _feeJournal.DBFind(True, JournalList.DBFindEnum.TransactionID, _
+                     _feeJournal.DBFind(True, JournalList.DBFindEnum.ByTransactionID, _
                      _feeTransaction.Item(0).TransactionID)
                      If _feeJournal.Count > 0 Then
                         Dim _feeAccount As New AccountList

@@ -50,14 +50,14 @@ Public Class rptSimpleWorkReleasePay
             If sEntities.Length > 1 Then
                 sEntities = sEntities.Remove(sEntities.LastIndexOf(","), 1)
                 sEntities &= ")"
-                _Entities.DBFind(False, FinancialEntityList.DBFindEnum.FindEntitiesInListIDs, sEntities)
+                _Entities.DBFind(False, FinancialEntityList.DBFindEnum.EntityIDList, sEntities)
             Else : sEntities = ""
             End If
 
             If sReceipts.Length > 1 Then : sReceipts = sReceipts.Remove(sReceipts.LastIndexOf(","), 1)
                 sReceipts &= ")"
-                _WRPaymentDetails.DBFind(False, TransactionDetailList.DBFindEnum.FindDetailsInListOfTransactions, sReceipts)
-                _WRPayments.DBFind(False, TransactionList.DBFindEnum.QueryForWorkReleasePayments, sReceipts)
+                _WRPaymentDetails.DBFind(False, TransactionDetailList.DBFindEnum.ByTransactionIDList, sReceipts)
+                _WRPayments.DBFind(False, TransactionList.DBFindEnum.TransactionIDInList, sReceipts)
             Else : sReceipts = ""
             End If
 
@@ -149,7 +149,7 @@ Public Class rptSimpleWorkReleasePay
 
             Dim bOverride As Boolean = False
             Dim bVoid As Boolean = False
-            Dim vGrossAmount As Object = _WRPaymentDetails.Find(TransactionDetailList.FindEnum.FindPartialDetailsForTransaction, _WRPayment.TransactionID).GrossAmount
+            Dim vGrossAmount As Object = _WRPaymentDetails.Find(TransactionDetailList.FindEnum.ByTransactionID, _WRPayment.TransactionID).GrossAmount
             ' A gross amount of -1 marks an override. Such a row shows a blank gross and adds
             ' nothing to the gross total.
             If vGrossAmount = -1 Then : bOverride = True : End If
@@ -179,7 +179,7 @@ Public Class rptSimpleWorkReleasePay
             ' Reversals and voids print as negatives. Net 1000 with fees 300 gives 700 to the
             ' resident, printed as -700. A negative to-resident amount is clamped to 0 rather than
             ' flipped.
-            If _WRPayment.Type = TransactionType.WorkReleasePresentationReversal OrElse _WRPayment.Type = TransactionType.WorkReleasePresentationVoid Then
+            If _WRPayment.Type = libLockdown.Transaction.TransactionType.WorkReleasePresentationReversal OrElse _WRPayment.Type = libLockdown.Transaction.TransactionType.WorkReleasePresentationVoid Then
                 vGrossAmount = vGrossAmount * -1
                 vNetAmount = vNetAmount * -1
                 iFees = iFees * -1

@@ -154,8 +154,8 @@ Public Class rptTagSummary
             Do Until _TagSumAll <> 0 Or _TagSumCleared <> 0 'if they are BOTH zero, move on to the next one
                 'both are zero, move on to the next one
 
-                _TagSumAll = TransactionList.DBSum(TransactionList.DBSumEnum.Tag, _Tags(_iIndex).TagID, _Fund.EntityID, False, _StartDate, _EndDate)
-                _TagSumCleared = TransactionList.DBSum(TransactionList.DBSumEnum.Tag, _Tags(_iIndex).TagID, _Fund.EntityID, True, _StartDate, _EndDate)
+                _TagSumAll = TransactionList.DBSum(TransactionList.DBSumEnum.BillsByTagID, _Tags(_iIndex).TagID, _Fund.EntityID, False, _StartDate, _EndDate)
+                _TagSumCleared = TransactionList.DBSum(TransactionList.DBSumEnum.BillsByTagID, _Tags(_iIndex).TagID, _Fund.EntityID, True, _StartDate, _EndDate)
 
                 If _TagSumAll = 0 And _TagSumCleared = 0 Then
                     _iIndex += 1 'MOVE ON, BOTH ARE ZERO

@@ -408,12 +408,12 @@ Public Class rptTagSweep
       Me.lblDebtStatus.Text = sStatus
 
       'ensure date logic is not case duplication, not meaningful anymore for full indefinite(2017/09/25 also for daily debt so no check on RuleID)
-      If DateDiff(DateInterval.Year, _AutoTransaction.DateStart, _AutoTransaction.DateEnd) >= 49 AndAlso _AutoTransaction.ProcessingMethod = AutoTransaction.ProcessingMethods.AmountBasedOnDays Then
+      If DateDiff(DateInterval.Year, _AutoTransaction.DateStart, _AutoTransaction.DateEnd) >= 49 AndAlso _AutoTransaction.ProcessingMethod = AutoTransaction.ProcessingMethods.ByEndDate Then
         bIsFullIndefinite = True
       End If
 
       ' One-time debts use the stored TotalAmount. Other methods use GetTotalAmount.
-      If _AutoTransaction.ProcessingMethod = AutoTransaction.ProcessingMethods.OneTimeDebt Then
+      If _AutoTransaction.ProcessingMethod = AutoTransaction.ProcessingMethods.ByTotalAmount Then
         Me.lblTotalDebt.Text = MoneyFormat(_AutoTransaction.TotalAmount)
       Else
         If bIsFullIndefinite = True Then

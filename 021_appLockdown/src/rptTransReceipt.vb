@@ -611,7 +611,7 @@ Public Class rptTransReceipt
 
             ' Details for every listed transaction are loaded once here; the detail rows and the
             ' footer look up the depositor, printed flag and signature in this list.
-            _TransactionDetails.DBFind(_Transactions, TransactionDetailList.DBFindListEnum.FindByTransactionID)
+            _TransactionDetails.DBFind(_Transactions, TransactionDetailList.DBFindListEnum.ByTransactionID)
             ' With no parentless transaction, the first one stands in as main, so an empty list
             ' fails here.
             If _MainTransaction Is Nothing Then
@@ -711,7 +711,7 @@ Public Class rptTransReceipt
                 ' above stay.
                 If _Resident.EntityID <> _Transaction.PrimaryEntityID And _Resident.EntityID <> _Transaction.SecEntityID And _Resident.EntityID <> _Transaction.ThirdEntityID Then
                     Dim primaryent As New FinancialEntityList
-                    primaryent.DBFind(True, FinancialEntityList.DBFindEnum.FindByEntityID, _Transaction.PrimaryEntityID)
+                    primaryent.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _Transaction.PrimaryEntityID)
                     If primaryent.Count > 0 Then
                         txtComment.Text = primaryent(0).DisplayName & vbCrLf & _Transaction.DisplayComment(primaryent(0).EntityID)
                         lblAmount.Text = _Transaction.DisplayAdjustAmount(primaryent(0))
@@ -726,7 +726,7 @@ Public Class rptTransReceipt
                     End If
                 Else
                     Dim tranDetail As libLockdown.TransactionDetail
-                    tranDetail = _TransactionDetails.Find(TransactionDetailList.FindEnum.FindByTransactionID, _Transaction.TransactionID)
+                    tranDetail = _TransactionDetails.Find(TransactionDetailList.FindEnum.ByTransactionID, _Transaction.TransactionID)
                     txtComment.Text = _Transaction.DisplayComment(_Resident.EntityID)
                     lblAmount.Text = _Transaction.DisplayAdjustAmount(_Resident)
                     If tranDetail IsNot Nothing Then
@@ -742,7 +742,7 @@ Public Class rptTransReceipt
                 txtComment.Text &= " VOID!"
             End If
 
-            Dim tran = _TransactionDetails.Find(TransactionDetailList.FindEnum.FindByTransactionID, _Transaction.TransactionID)
+            Dim tran = _TransactionDetails.Find(TransactionDetailList.FindEnum.ByTransactionID, _Transaction.TransactionID)
             If tran IsNot Nothing Then
                 ' Once shown, the reprint mark stays visible for the rest of the report.
                 If tran.Printed And Globals.GlobalSettings.UserOptions.ReceiptShowReprint() Then
@@ -831,7 +831,7 @@ Public Class rptTransReceipt
 
                     tacct.Remove()
                 End If
-                If _Resident.EntityGroup = FinancialEntity.EntityGroupEnum.Residents Then
+                If _Resident.EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then
                     ' The four parts are joined and trimmed so a location made only of blanks
                     ' prints nothing.
                     If (String.Concat(_Resident.Location1, " ", _Resident.Location2, " ", _Resident.Location3, " ", _Resident.Location4).Trim.Length > 0) Then
@@ -850,12 +850,12 @@ Public Class rptTransReceipt
         lblSiteName.Text = Globals.GlobalSettings.Site.Name
         lblSiteName.Text = Globals.GlobalSettings.Site.Name
         Dim banks As New BankAccountList
-        banks.DBFind(BankAccountList.DBFindEnum.FindByShowOnCashDrawer, 0, True)
+        banks.DBFind(BankAccountList.DBFindEnum.All, 0, True)
         ' The bank account name takes the place of the site name only when more than one bank
         ' account is shown on cash drawers and the main transaction's account is among them.
         If banks.Count > 1 Then
             Dim fBank As BankAccount
-            fBank = banks.Find(BankAccountList.FindEnum.FindByBankAccountID, _MainTransaction.BankAccountID)
+            fBank = banks.Find(BankAccountList.FindEnum.ByID, _MainTransaction.BankAccountID)
             If fBank IsNot Nothing Then
                 lblSiteName.Text = fBank.AccountName
             End If
@@ -873,7 +873,7 @@ Public Class rptTransReceipt
         lblLogBy.Text = ""
         If _MainTransaction.UserID > 0 Then
             Dim users As New UserList
-            users.DBFind(UserList.DBFindEnum.FindByUserID, _MainTransaction.UserID)
+            users.DBFind(UserList.DBFindEnum.ByUserID, _MainTransaction.UserID)
             If users.Count > 0 Then
                 lblLogBy.Text = "By: " & users(0).UserName
             End If
@@ -881,7 +881,7 @@ Public Class rptTransReceipt
 
         If _MainTransaction.CashDrawerID > 0 Then
             Dim drawers As New CashDrawerList
-            drawers.DBFind(CashDrawerList.DBFindEnum.FindByCashDrawerID, _MainTransaction.CashDrawerID)
+            drawers.DBFind(CashDrawerList.DBFindEnum.ByID, _MainTransaction.CashDrawerID)
             If drawers.Count > 0 Then
                 ' A space separates the user and the drawer only when a user name was printed.
                 If lblLogBy.Text.Trim.Length > 0 Then
@@ -939,7 +939,7 @@ Public Class rptTransReceipt
         If GlobalSettings.StationConfig.AllowSharedFolders Then
             Dim DirInfo As New IO.DirectoryInfo(GlobalSettings.StationConfig.SharedSignatureFolder)
             If DirInfo.Exists Then
-                Dim detail = _TransactionDetails.Find(TransactionDetailList.FindEnum.FindByTransactionID, _MainTransaction.TransactionID)
+                Dim detail = _TransactionDetails.Find(TransactionDetailList.FindEnum.ByTransactionID, _MainTransaction.TransactionID)
                 If detail IsNot Nothing Then
                     Dim FileInfos() As System.IO.FileInfo = DirInfo.GetFiles(String.Concat(detail.SignatureGuid, ".dat"))
                     If FileInfos.Length > 0 Then
@@ -956,9 +956,9 @@ Public Class rptTransReceipt
                 End If
             End If
         Else
-            Dim detail = _TransactionDetails.Find(TransactionDetailList.FindEnum.FindByTransactionID, _MainTransaction.TransactionID)
+            Dim detail = _TransactionDetails.Find(TransactionDetailList.FindEnum.ByTransactionID, _MainTransaction.TransactionID)
             If detail IsNot Nothing Then
-                Dim imageStream As Stream = SharedDocument.GetDataByNameAndType(String.Concat(detail.SignatureGuid, ".dat"), SharedDocument.FileTypes.SignatureDat)
+                Dim imageStream As Stream = SharedDocument.GetDataByNameAndType(String.Concat(detail.SignatureGuid, ".dat"), SharedDocument.FileTypes.Signature)
                 If imageStream IsNot Nothing Then
                     Dim signImage As Image = Image.FromStream(imageStream)
                     PicSignature.SizeMode = SectionReportModel.SizeModes.Stretch
@@ -981,7 +981,7 @@ Public Class rptTransReceipt
     ''' data are deserialized. With no colon, IndexOf gives -1 and Substring throws; a count beyond
     ''' the decoded length makes the MemoryStream throw.
     ''' </summary>
-    Private Shared Function DeserializeBase64(ByVal sSerialized As String) As Object
+    Friend Shared Function DeserializeBase64(ByVal sSerialized As String) As Object
         Dim A As Integer, EncodedBytes() As Byte, B As String
         A = sSerialized.IndexOf(":")
         B = sSerialized.Substring(0, A)

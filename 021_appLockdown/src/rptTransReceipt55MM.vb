@@ -544,7 +544,7 @@ Public Class rptTransReceipt55MM
             Next
 
             ' Go ahead and load the transaction details
-            _TransactionDetails.DBFind(_Transactions, TransactionDetailList.DBFindListEnum.bfTransactionID)
+            _TransactionDetails.DBFind(_Transactions, TransactionDetailList.DBFindListEnum.ByTransactionID)
             If _MainTransaction Is Nothing Then
                 _MainTransaction = _Transactions(0)
             End If
@@ -667,7 +667,7 @@ Public Class rptTransReceipt55MM
             ' type are then shown from the primary entity's side.
             If Not (_Resident.EntityID = _Transaction.PrimaryEntityID) And Not (_Resident.EntityID = _Transaction.SecEntityID) And Not (_Resident.EntityID = _Transaction.ThirdEntityID) Then
                 Dim fl As New FinancialEntityList
-                fl.DBFind(True, FinancialEntityList.DBFindEnum.bfEntityID, _Transaction.PrimaryEntityID)
+                fl.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _Transaction.PrimaryEntityID)
 
                 If fl.Count > 0 Then
                     Dim fe As FinancialEntity = fl(0)
@@ -686,7 +686,7 @@ Public Class rptTransReceipt55MM
                     End If
                 End If
             Else
-                Dim td As TransactionDetail = _TransactionDetails.Find(TransactionDetailList.FindEnum.FindTransactionID, _Transaction.TransactionID)
+                Dim td As TransactionDetail = _TransactionDetails.Find(TransactionDetailList.FindEnum.ByTransactionID, _Transaction.TransactionID)
                 txtComment.Text = _Transaction.DisplayComment(_Resident.EntityID)
                 lblAmount.Text = _Transaction.DisplayAdjustAmount(_Resident)
 
@@ -706,7 +706,7 @@ Public Class rptTransReceipt55MM
             txtComment.Text &= " VOID!"
         End If
 
-        Dim tdc As TransactionDetail = _TransactionDetails.Find(TransactionDetailList.FindEnum.FindTransactionID, _Transaction.TransactionID)
+        Dim tdc As TransactionDetail = _TransactionDetails.Find(TransactionDetailList.FindEnum.ByTransactionID, _Transaction.TransactionID)
 
         ' Set the Reprint value here..
         If Not tdc Is Nothing Then
@@ -787,9 +787,9 @@ Public Class rptTransReceipt55MM
 
                     ' We don't really care what account this resident has
                     _PriorAccountChanges.SinceDate = _MainTransaction.DatePosted
-                    _PriorAccountChanges.SinceTransactionID = _MainTransaction.TransactionID
+                    _PriorAccountChanges.SinceTransactionID = CInt(_MainTransaction.TransactionID)
                     _PriorAccountChanges.LoadChangesByAccountID(GlobalSettings.Database, True, CInt(fa.AccountID), 0)
-                    lUndoAmount = _PriorAccountChanges.GetBalanceChangeByID(fa.AccountID, fa.IsDebitBalance)
+                    lUndoAmount = _PriorAccountChanges.GetBalanceChangeByID(CInt(fa.AccountID), fa.IsDebitBalance)
                     lUndoAmount = fa.Balance - lUndoAmount
 
                     txtPriorBalance.Text = MoneyFormat(lUndoAmount)
@@ -798,7 +798,7 @@ Public Class rptTransReceipt55MM
                 End If
 
                 ' If they are only a resident, not a visitor, then they have a location
-                If _Resident.EntityGroup = FinancialEntity.EntityGroupEnum.efeInmate Then
+                If _Resident.EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then
                     Dim sCheckBlank As String
                     ' The spaces are joined in, so a trimmed length of zero means all four parts
                     ' are blank.
@@ -820,12 +820,12 @@ Public Class rptTransReceipt55MM
         lblSiteName.Text = GlobalSettings.Site.Name
 
         Dim bal As New BankAccountList
-        bal.DBFind(BankAccountList.DBFindEnum.bfPermissionsOnly, 0, True)
+        bal.DBFind(BankAccountList.DBFindEnum.All, 0, True)
 
         ' The site name is replaced by the bank account name only when the user may see more than
         ' one bank account.
         If bal.Count > 1 Then
-            Dim bao As BankAccount = bal.Find(BankAccountList.FindEnum.bfBankAccountID, _MainTransaction.BankAccountID)
+            Dim bao As BankAccount = bal.Find(BankAccountList.FindEnum.ByID, _MainTransaction.BankAccountID)
             If Not bao Is Nothing Then
                 lblSiteName.Text = bao.AccountName
             End If
@@ -847,7 +847,7 @@ Public Class rptTransReceipt55MM
 
         If _MainTransaction.UserID > 0 Then
             Dim ul As New UserList
-            ul.DBFind(UserList.DBFindEnum.bfUserID, _MainTransaction.UserID)
+            ul.DBFind(UserList.DBFindEnum.ByUserID, _MainTransaction.UserID)
             If ul.Count > 0 Then
                 lblLogBy.Text = "By: " & ul(0).UserName
             End If
@@ -907,7 +907,7 @@ Public Class rptTransReceipt55MM
             ' Now lets show the signature if we have it
             Dim di As New IO.DirectoryInfo(GlobalSettings.StationConfig.SharedSignatureFolder)
             If di.Exists Then
-                Dim td As TransactionDetail = _TransactionDetails.Find(TransactionDetailList.FindEnum.FindTransactionID, _MainTransaction.TransactionID)
+                Dim td As TransactionDetail = _TransactionDetails.Find(TransactionDetailList.FindEnum.ByTransactionID, _MainTransaction.TransactionID)
                 If Not td Is Nothing Then
 
                     ' The GUID plus ".dat" is used as a search pattern, and only the first match
@@ -933,9 +933,9 @@ Public Class rptTransReceipt55MM
 
         Else
 
-            Dim td As TransactionDetail = _TransactionDetails.Find(TransactionDetailList.FindEnum.FindTransactionID, _MainTransaction.TransactionID)
+            Dim td As TransactionDetail = _TransactionDetails.Find(TransactionDetailList.FindEnum.ByTransactionID, _MainTransaction.TransactionID)
             If Not td Is Nothing Then
-                Dim mSignature As IO.Stream = SharedDocument.GetDataByNameAndType("" & td.SignatureGuid & ".dat", SharedDocument.FileTypes.ftSignature)
+                Dim mSignature As IO.Stream = SharedDocument.GetDataByNameAndType("" & td.SignatureGuid & ".dat", SharedDocument.FileTypes.Signature)
                 If Not mSignature Is Nothing Then
                     Dim oSignature As System.Drawing.Image = System.Drawing.Image.FromStream(mSignature)
                     PicSignature.SizeMode = GrapeCity.ActiveReports.SectionReportModel.SizeModes.Stretch

@@ -22,7 +22,7 @@ Public Class rptTransReceiptThermal
             Next
             ' All detail rows for the list are loaded once here and then looked up by
             ' TransactionID per row and in the footer.
-            _TransactionDetails.DBFind(_Transactions, libLockdown.TransactionDetailList.DBFindListEnum.TransactionID)
+            _TransactionDetails.DBFind(_Transactions, libLockdown.TransactionDetailList.DBFindListEnum.ByTransactionID)
             ' With no parent transaction in the list, the first item is used, so the list needs at
             ' least one transaction.
             If _MainTransaction Is Nothing Then _MainTransaction = _Transactions.Item(0)
@@ -120,7 +120,7 @@ Public Class rptTransReceiptThermal
                 ' here hides it again, so one such row shows it for the whole receipt, and that
                 ' also decides the footer layout.
                 If libLockdown.Globals.GlobalSettings.UserOptions.ReleaseVerbiageEnabled("") = True _
-                        And _Transaction.Type = libLockdown.Transaction.TransactionType.Release And _Transaction.BillType = libLockdown.Transaction.BillTypeEnum.ATMCardPurchase Then
+                        And _Transaction.Type = libLockdown.Transaction.TransactionType.ResidentRelease And _Transaction.BillType = libLockdown.Transaction.BillTypeEnum.ATMCardPurchase Then
                     ' A nonzero debit card library selects ReleaseVerbiage; zero selects
                     ' CaldenexReleaseVerbiage.
                     If libLockdown.Globals.GlobalSettings.UserOptions.DebitCardLibrary("") <> 0 Then
@@ -166,7 +166,7 @@ Public Class rptTransReceiptThermal
                     End If
                 End If
             Else
-                Dim transDetail As libLockdown.TransactionDetail = _TransactionDetails.Find(libLockdown.TransactionDetailList.FindEnum.TransactionID, _Transaction.TransactionID)
+                Dim transDetail As libLockdown.TransactionDetail = _TransactionDetails.Find(libLockdown.TransactionDetailList.FindEnum.ByTransactionID, _Transaction.TransactionID)
                 txtComment.Text = _Transaction.DisplayComment(_Resident.EntityID)
                 lblAmount.Text = _Transaction.DisplayAdjustAmount(_Resident)
                 If transDetail IsNot Nothing Then
@@ -183,7 +183,7 @@ Public Class rptTransReceiptThermal
             txtComment.Text &= " VOID!"
         End If
 
-        Dim TransDetail2 As libLockdown.TransactionDetail = _TransactionDetails.Find(libLockdown.TransactionDetailList.FindEnum.TransactionID, _Transaction.TransactionID)
+        Dim TransDetail2 As libLockdown.TransactionDetail = _TransactionDetails.Find(libLockdown.TransactionDetailList.FindEnum.ByTransactionID, _Transaction.TransactionID)
         If TransDetail2 IsNot Nothing Then
             ' Any printed row with the option on marks the receipt as a reprint. Nothing here
             ' clears the flag for later rows.
@@ -249,7 +249,7 @@ Public Class rptTransReceiptThermal
                     txtPriorBalance.Text = modGeneral.MoneyFormat(newbalance)
                     ResidentAccount.Remove()
                 End If
-                If _Resident.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Inmate Then
+                If _Resident.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Resident Then
                     Dim settingHasValueCheck As String = _Resident.Location1 & " " & _Resident.Location2 & " " & _Resident.Location3 & " " & _Resident.Location4
                     ' The check stops an all-blank location from printing as "Loc:" followed by
                     ' spaces.
@@ -269,11 +269,11 @@ Public Class rptTransReceiptThermal
 
         lblSiteName.Text = libLockdown.Globals.GlobalSettings.Site.Name
         Dim bankaccounts As New libLockdown.BankAccountList
-        bankaccounts.DBFind(libLockdown.BankAccountList.DBFindEnum.SiteID, 0, True)
+        bankaccounts.DBFind(libLockdown.BankAccountList.DBFindEnum.All, 0, True)
         ' Only when several bank accounts are found does the header show the main transaction's
         ' bank account name instead of the site name.
         If bankaccounts.Count > 1 Then
-            Dim bankaccount As libLockdown.BankAccount = bankaccounts.Find(libLockdown.BankAccountList.FindEnum.BankAccountID, _MainTransaction.BankAccountID)
+            Dim bankaccount As libLockdown.BankAccount = bankaccounts.Find(libLockdown.BankAccountList.FindEnum.ByID, _MainTransaction.BankAccountID)
             If bankaccount IsNot Nothing Then
                 lblSiteName.Text = bankaccount.AccountName
             End If
@@ -291,14 +291,14 @@ Public Class rptTransReceiptThermal
         lblLogBy.Text = ""
         If _MainTransaction.UserID > 0 Then
             Dim userfind As New libLockdown.UserList
-            userfind.DBFind(libLockdown.UserList.DBFindEnum.UserID, _MainTransaction.UserID)
+            userfind.DBFind(libLockdown.UserList.DBFindEnum.ByUserID, _MainTransaction.UserID)
             If userfind.Count > 0 Then
                 lblLogBy.Text = "By: " & userfind(0).UserName
             End If
         End If
         If _MainTransaction.CashDrawerID > 0 Then
             Dim drawerfind As New libLockdown.CashDrawerList
-            drawerfind.DBFind(libLockdown.CashDrawerList.DBFindEnum.CashDrawerID, _MainTransaction.CashDrawerID)
+            drawerfind.DBFind(libLockdown.CashDrawerList.DBFindEnum.ByID, _MainTransaction.CashDrawerID)
             If drawerfind.Count > 0 Then
                 ' A space is added only when a user name is already present, so a drawer alone
                 ' prints as "From: ...".
@@ -347,7 +347,7 @@ Public Class rptTransReceiptThermal
         If libLockdown.Globals.GlobalSettings.StationConfig.AllowSharedFolders Then
             Dim SignaturePath As New System.IO.DirectoryInfo(libLockdown.Globals.GlobalSettings.StationConfig.SharedSignatureFolder)
             If SignaturePath.Exists Then
-                Dim transDetail As libLockdown.TransactionDetail = _TransactionDetails.Find(libLockdown.TransactionDetailList.FindEnum.TransactionID, _MainTransaction.TransactionID)
+                Dim transDetail As libLockdown.TransactionDetail = _TransactionDetails.Find(libLockdown.TransactionDetailList.FindEnum.ByTransactionID, _MainTransaction.TransactionID)
                 If transDetail IsNot Nothing Then
                     ' Each signature file is named after the signature GUID with a .dat extension.
                     Dim sFiles() As System.IO.FileInfo = SignaturePath.GetFiles(transDetail.SignatureGuid & ".dat")
@@ -368,11 +368,11 @@ Public Class rptTransReceiptThermal
             End If
 
         Else
-            Dim transDetail As libLockdown.TransactionDetail = _TransactionDetails.Find(libLockdown.TransactionDetailList.FindEnum.TransactionID, _MainTransaction.TransactionID)
+            Dim transDetail As libLockdown.TransactionDetail = _TransactionDetails.Find(libLockdown.TransactionDetailList.FindEnum.ByTransactionID, _MainTransaction.TransactionID)
             If transDetail IsNot Nothing Then
                 ' Without shared folders, the signature is read from the shared document store as
                 ' a plain image stream.
-                Dim SignImage As System.IO.Stream = libLockdown.SharedDocument.GetDataByNameAndType(transDetail.SignatureGuid & ".dat", libLockdown.SharedDocument.FileTypes.Image)
+                Dim SignImage As System.IO.Stream = libLockdown.SharedDocument.GetDataByNameAndType(transDetail.SignatureGuid & ".dat", libLockdown.SharedDocument.FileTypes.Signature)
                 If SignImage IsNot Nothing Then
                     Dim TPic As System.Drawing.Image = System.Drawing.Image.FromStream(SignImage)
                     PicSignature.SizeMode = GrapeCity.ActiveReports.SectionReportModel.SizeModes.Stretch

@@ -71,7 +71,7 @@ Public Class rptTransactions
                         sbEntityIDList.Append(")")
 
 
-                        _PrimaryEntities.DBFind(False, FinancialEntityList.DBFindEnum.dbfTransactionPrimaryEntities, sbEntityIDList.ToString)
+                        _PrimaryEntities.DBFind(False, FinancialEntityList.DBFindEnum.EntityIDList, sbEntityIDList.ToString)
 
                         sbEntityIDList = New System.Text.StringBuilder
                         count = 0
@@ -87,7 +87,7 @@ Public Class rptTransactions
                 sbEntityIDList.Append(")")
 
 
-                _PrimaryEntities.DBFind(False, FinancialEntityList.DBFindEnum.dbfTransactionPrimaryEntities, sbEntityIDList.ToString)
+                _PrimaryEntities.DBFind(False, FinancialEntityList.DBFindEnum.EntityIDList, sbEntityIDList.ToString)
 
             End If
 
@@ -706,24 +706,24 @@ Public Class rptTransactions
             Dim pe As libLockdown.FinancialEntity
             pe = _PrimaryEntities.Find(_Transaction.PrimaryEntityID)
             Select Case _Transaction.Type
-                Case Transaction.TransactionType.tranCheck
+                Case Transaction.TransactionType.Check
                     txtComment.Text = "Check " & _Transaction.DisplayCheckNumber & " " & _Transaction.PayableTo
-                Case Transaction.TransactionType.tranCharge
+                Case Transaction.TransactionType.Bill
                     txtComment.Text = _Transaction.CommentOrig
-                Case Transaction.TransactionType.tranVoidedCheck
+                Case Transaction.TransactionType.CheckVoid
                     ' Looks up the original check through OrigTransactionID. If none is found, the
                     ' row still prints with a placeholder description.
-                    _tempTransactions.DBFind(True, TransactionList.DBFindEnum.dbfLinkID1, _Transaction.OrigTransactionID)
+                    _tempTransactions.DBFind(True, TransactionList.DBFindEnum.TransactionByID, _Transaction.OrigTransactionID)
                     If _tempTransactions.Count < 1 Then
                         txtComment.Text = "UNKNOWN VOIDED CHECK"
                     Else
                         Dim tTrans As Transaction = _tempTransactions.Item(0)
                         txtComment.Text = "Check " & tTrans.CheckNumber & " " & tTrans.PayableTo
                     End If
-                Case Transaction.TransactionType.tranACH
+                Case Transaction.TransactionType.ACH
                     txtComment.Text = _Transaction.CommentOrig
                     lblNumber.Text = "ACH"
-                Case Transaction.TransactionType.tranCashAdd
+                Case Transaction.TransactionType.Add
                     If pe.EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then
                         txtComment.Text = _Transaction.DisplayAddType & " for " & pe.DisplayNameID
                     Else
@@ -731,7 +731,7 @@ Public Class rptTransactions
                     End If
 
                     lblNumber.Text = _Transaction.DisplayType
-                Case Transaction.TransactionType.tranACHIn
+                Case Transaction.TransactionType.ACHDeposit
                     If pe.EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then
                         txtComment.Text = "ACH Deposit for " & pe.DisplayNameID
                     Else

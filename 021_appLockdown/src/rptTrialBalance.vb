@@ -238,33 +238,33 @@ Public Class rptTrialBalance
         '
         ' Load Bank Accounts From The Database
         '
-        BankAccounts.DBFind(BankAccountList.DBFindEnum.DBFindEnum_All, 0, True)
+        BankAccounts.DBFind(BankAccountList.DBFindEnum.All, 0, True)
 
         '
         ' Load Cash Drawers From The Database
         '
-        CashDrawers.DBFind(CashDrawerList.DBFindEnum.DBFindEnum_All, 0, True)
+        CashDrawers.DBFind(CashDrawerList.DBFindEnum.All, 0, True)
 
         '
         ' Get The Site Funds
         '
-        SiteFunds.DBFind(True, FinancialEntityList.DBFindEnum.DBFindEnum_Type, FinancialEntity.FinancialEntityTypes.Site, False)
-        SiteFunds.DBFind(False, FinancialEntityList.DBFindEnum.DBFindEnum_CLDisplayZeroBalances, 2, 1)
+        SiteFunds.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.SiteFund, False)
+        SiteFunds.DBFind(False, FinancialEntityList.DBFindEnum.EntityGroupAndSubGroup, 2, 1)
 
         '
         ' Get The Vendors
         '
-        Vendors.DBFind(True, FinancialEntityList.DBFindEnum.DBFindEnum_Type, FinancialEntity.FinancialEntityTypes.Vendor, False)
+        Vendors.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Vendor, False)
 
         '
         ' Get the customer Sites
         '
-        CustomerSites.DBFind(True, FinancialEntityList.DBFindEnum.DBFindEnum_Type, FinancialEntity.FinancialEntityTypes.CustomerSite, False)
+        CustomerSites.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.CustomerSite, False)
 
         '
         ' Get the Products
         '
-        Products.DBFind(True, ProductList.DBFindEnum.DBFindEnum_IncludeInact, 0)
+        Products.DBFind(True, ProductList.DBFindEnum.All, 0)
 
         '
         ' Go find all of the Financial Entities
@@ -273,7 +273,7 @@ Public Class rptTrialBalance
             ' Loaded only when details are shown. Detail_Format looks entities up only under the
             ' same flag.
             AllEntities = New FinancialEntityList
-            AllEntities.DBFind(True, FinancialEntityList.DBFindEnum.DBFindEnum_All, 0)
+            AllEntities.DBFind(True, FinancialEntityList.DBFindEnum.All, 0)
         End If
 
 
@@ -466,7 +466,7 @@ Public Class rptTrialBalance
 
         If _bUseStartDate Then
 
-            If _Account.Type = Account.AccountType.Revenues Then
+            If _Account.Type = Account.AccountType.Income Then
                 '
                 ' Added Code to Reflect changes in Revenue and Expense Accounts.
                 ' Should put the code inside each type of report.
@@ -493,7 +493,7 @@ Public Class rptTrialBalance
                         _REAdjust += iJournalValue
                     End If
                 End If
-            ElseIf _Account.Type = Account.AccountType.Expenses Then
+            ElseIf _Account.Type = Account.AccountType.Expense Then
 
                 If _PeriodEnum = enumTrialBalancePeriod.YEAR_TO_DATE Then
                     ' In year-to-date mode the current-month start changes are used in place of
@@ -521,7 +521,7 @@ Public Class rptTrialBalance
 
                 End If
 
-            ElseIf _Account.Type = Account.AccountType.Gov_Equity Then
+            ElseIf _Account.Type = Account.AccountType.Equity Then
 
                 ' 9000 takes the general adjustment. 9001 takes only the adjustment for its own
                 ' SubAccountKey, and no change if none was recorded.
@@ -644,8 +644,8 @@ Public Class rptTrialBalance
                 End Select
             Else
                 If _Account.AccountNumber <> 1999 And _Account.AccountNumber <> 2999 _
-                    And _Account.Type <> Account.AccountType.AsOfPriorCyCloses _
-                    And _Account.Type <> Account.AccountType.Dummy_Account_SuspenseCash Then
+                    And _Account.Type <> Account.AccountType.CollectCommissary _
+                    And _Account.Type <> Account.AccountType.Inventory Then
                     Return True
                 End If
             End If

@@ -131,13 +131,13 @@ Partial Public Class rptTrialBalanceBasic
         FormatPageHeader(PageHeader)
 
         ' Load all the lists of accounts
-        BankAccounts.DBFind(BankAccountList.DBFindEnum.FindAll, 0)
-        CashDrawers.DBFind(CashDrawerList.DBFindEnum.FindAll, 0)
-        SiteFunds.DBFind(True, FinancialEntityList.DBFindEnum.FindEntityTypeGroupID, 2)
-        SiteFunds.DBFind(False, FinancialEntityList.DBFindEnum.FindEndOfMonth, 2, 1)
-        Vendors.DBFind(True, FinancialEntityList.DBFindEnum.FindEntityTypeGroupID, 3)
-        CustomerSites.DBFind(True, FinancialEntityList.DBFindEnum.FindEntityTypeGroupID, 5)
-        Products.DBFind(True, ProductList.DBFindEnum.FindAll, 0)
+        BankAccounts.DBFind(BankAccountList.DBFindEnum.All, 0)
+        CashDrawers.DBFind(CashDrawerList.DBFindEnum.All, 0)
+        SiteFunds.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, 2)
+        SiteFunds.DBFind(False, FinancialEntityList.DBFindEnum.EntityGroupAndSubGroup, 2, 1)
+        Vendors.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, 3)
+        CustomerSites.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, 5)
+        Products.DBFind(True, ProductList.DBFindEnum.All, 0)
 
         If _bUseSinceDate Then
             _AccountChanges.SinceDate = _SinceDate

@@ -360,12 +360,12 @@ Public Class rptUnRemittedTagSweep
             ' DateDiff by year counts calendar-year boundaries, so 2000-12-31 to 2049-01-01 counts
             ' as 49. A manual debt spanning 49 or more such years has no meaningful total or
             ' remainder.
-            If 49 <= DateDiff(DateInterval.Year, _AutoTransaction.DateStart, _AutoTransaction.DateEnd) AndAlso _AutoTransaction.ProcessingMethod = AutoTransaction.ProcessingMethods.Manual Then
+            If 49 <= DateDiff(DateInterval.Year, _AutoTransaction.DateStart, _AutoTransaction.DateEnd) AndAlso _AutoTransaction.ProcessingMethod = AutoTransaction.ProcessingMethods.ByEndDate Then
                 bIndefinite = True
             End If
             ' A TotalAmount debt always shows its fixed total, even when it also counts as
             ' indefinite.
-            If _AutoTransaction.ProcessingMethod = AutoTransaction.ProcessingMethods.TotalAmount Then
+            If _AutoTransaction.ProcessingMethod = AutoTransaction.ProcessingMethods.ByTotalAmount Then
                 lblTotalDebt.Text = MoneyFormat(_AutoTransaction.TotalAmount)
             Else
                 If bIndefinite Then

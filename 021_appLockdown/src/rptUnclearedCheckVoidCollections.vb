@@ -26,12 +26,12 @@ Public Class rptUnclearedCheckVoidCollections
             ' and entities below are all built from this list, so it must load first. Set this
             ' property before the report runs, because FetchData reads the enumerator created
             ' here.
-            _ChildVoids.DBFind(True, TransactionList.DBFindEnum.DBFIND_VOIDEDTRANSACTIONIDEQUALS, _ComboVoid.TransactionID)
+            _ChildVoids.DBFind(True, TransactionList.DBFindEnum.TransactionsByOrigTransactionID, _ComboVoid.TransactionID)
 
             _TransactionEnumerator = _ChildVoids.GetLockedEnumerator
-            _Checks.DBFind(True, TransactionList.DBFindEnum.DBFIND_COLLECTIONORIGINALTRANSACTIONID_IN, _ChildVoids.BuildOrigTransactionIDList)
+            _Checks.DBFind(True, TransactionList.DBFindEnum.TransactionIDInList, _ChildVoids.BuildOrigTransactionIDList)
 
-            _Entities.DBFind(True, FinancialEntityList.DBFindEnum.DBFIND_TRANSACTIONIDMATCHESRESIDENTS, _ChildVoids.BuildPrimaryEntityIDList)
+            _Entities.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, _ChildVoids.BuildPrimaryEntityIDList)
 
         End Set
     End Property
@@ -114,7 +114,7 @@ Public Class rptUnclearedCheckVoidCollections
         If _Transaction IsNot Nothing Then
             oEntity = _Entities.Find(_Transaction.PrimaryEntityID)
             Dim orig As Transaction = _Checks.Find(_Transaction.OrigTransactionID)
-            If oEntity.EntityGroup = FinancialEntity.EntityGroupEnum.Residents Then
+            If oEntity.EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then
                 lblAccount.Text = oEntity.ResidentIDString
             Else
                 lblAccount.Text = oEntity.Name

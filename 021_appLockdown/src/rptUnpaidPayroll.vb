@@ -104,7 +104,7 @@ Public Class rptUnpaidPayroll
 
             _JobPayGrades.DBFind(True, JobPayGradesList.DBFindEnum.All, Nothing)
 
-            _Jobs.DBFind(True, ResidentWorkerJobList.DBFindEnum.Active, Nothing, Nothing)
+            _Jobs.DBFind(True, ResidentWorkerJobList.DBFindEnum.AllActive, Nothing, Nothing)
 
             Dim sEntityIDList As String = _JobAssignments.BuildEntityIDListString
             _Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, sEntityIDList)
@@ -779,7 +779,7 @@ Public Class rptUnpaidPayroll
             iAssignedDays = 0
 
             iPay = 0
-            oJobAssignment = _JobAssignments.Find(JobAssignmentsList.FindEnum.JobAssignmentID, _JobAssignmentID)
+            oJobAssignment = _JobAssignments.Find(JobAssignmentsList.FindEnum.ByJobAssignmentID, _JobAssignmentID)
 
             If Not oJobAssignment Is Nothing Then
                 oPayGrade = _JobPayGrades.Find(oJobAssignment.JobPayGradeID)
@@ -802,17 +802,17 @@ Public Class rptUnpaidPayroll
                 ' Salary and monthly grades count the assigned days within the period. Weekly-days
                 ' grades use the recorded unpaid days, and hourly grades use hours.
                 Select Case oPayGrade.PayType
-                    Case JobPayGrade.PayTypes.MonthlyDaysWorked, JobPayGrade.PayTypes.Salary
+                    Case JobPayGrade.PayTypes.MonthsAssigned, JobPayGrade.PayTypes.DaysAssigned
 
                         iPayableDays = oJobAssignment.AssignedDaysInPeriod(_Start, _End)
-                    Case JobPayGrade.PayTypes.WeeklyDaysWorked
+                    Case JobPayGrade.PayTypes.DaysWorked
 
                         iPayableDays = oJobAssignment.UnpaidDaysWorked
-                    Case JobPayGrade.PayTypes.HourlyHoursWorked
+                    Case JobPayGrade.PayTypes.HoursWorked
 
                         ' This value only feeds the Days column. Pay comes from PayAmount below.
                         iHoursWorked = CInt(oJobAssignment.UnpaidHoursWorked)
-                    Case JobPayGrade.PayTypes.WeeklyHoursWorked
+                    Case JobPayGrade.PayTypes.MonthsOverrideable
                         ' A value of -1 means no unpaid days are recorded, so days are counted
                         ' from the assignments in the period instead.
                         If oJobAssignment.UnpaidDaysWorked <> -1 Then

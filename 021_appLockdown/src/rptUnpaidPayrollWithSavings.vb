@@ -35,7 +35,7 @@ Partial Public Class rptUnpaidPayrollWithSavings
             Dim jal As JobAssignmentsList = New JobAssignmentsList
             _JobAssignments = value
             _JobPayGrades.DBFind(True, JobPayGradesList.DBFindEnum.All, Nothing)
-            _Jobs.DBFind(True, ResidentWorkerJobList.DBFindEnum.GetSecurityLevelJobs, Nothing, Nothing)
+            _Jobs.DBFind(True, ResidentWorkerJobList.DBFindEnum.All, Nothing, Nothing)
             Dim sResIDs As String = "("
             For Each ja As JobAssignment In _JobAssignments
                 sResIDs = sResIDs & ja.EntityID & ","
@@ -43,7 +43,7 @@ Partial Public Class rptUnpaidPayrollWithSavings
             ' Drops the trailing comma, so IDs 5 and 9 give "(5,9)".
             sResIDs = sResIDs.Remove(sResIDs.Length - 1, 1)
             sResIDs = sResIDs & ")"
-            _Residents.DBFind(True, FinancialEntityList.DBFindEnum.ResidentsByIDs, sResIDs)
+            _Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, sResIDs)
             ' Rows come out in this resident order, then by DateAssigned within each resident.
             _Residents.ActivateFilter("", "LastName ASC, FirstName DESC, SSNString ASC", DataViewRowState.CurrentRows)
             'Have to load the initial pay periods here instead of on detail_format because
@@ -55,7 +55,7 @@ Partial Public Class rptUnpaidPayrollWithSavings
             For Each inmate As FinancialEntity In _Residents
                 ' Assignments are reloaded per resident for the current facility, so they can
                 ' include ones not in the assigned list; Detail_Format hides those rows.
-                jal.DBFind(True, JobAssignmentsList.DBFindEnum.FinancialEntityFacility, inmate.EntityID, Globals.GlobalSettings.CurrentFacility.FacilityID)
+                jal.DBFind(True, JobAssignmentsList.DBFindEnum.AllByEntityIDFacilityID, inmate.EntityID, Globals.GlobalSettings.CurrentFacility.FacilityID)
                 jal.ActivateFilter("", "DateAssigned ASC", DataViewRowState.CurrentRows)
                 For Each assignment As JobAssignment In jal
                     _UnpaidPayrollEnumerator.add(inmate.EntityID, assignment.JobAssignmentID)
@@ -157,7 +157,7 @@ Partial Public Class rptUnpaidPayrollWithSavings
 
 
         Dim iTotalPay As Int64 = 0
-        jab = _JobAssignments.Find(JobAssignmentsList.FindEnum.FindByID, _JobAssignmentID)
+        jab = _JobAssignments.Find(JobAssignmentsList.FindEnum.ByJobAssignmentID, _JobAssignmentID)
         If jab Is Nothing Then
             Me.Detail.Visible = False
             Exit Sub
@@ -187,15 +187,15 @@ Partial Public Class rptUnpaidPayrollWithSavings
         iDays = 0
         iHours = 0
         Select Case jpg.PayType
-            Case JobPayGrade.PayTypes.ManHours, JobPayGrade.PayTypes.Fixed
+            Case JobPayGrade.PayTypes.DaysAssigned, JobPayGrade.PayTypes.MonthsAssigned
                 'Just use the assigned days in the period. Entering unpaid worked days is only 
                 'for custom jobs.
                 iDays = jab.AssignedDaysInPeriod(_Start, _End)
-            Case JobPayGrade.PayTypes.PerDiem
+            Case JobPayGrade.PayTypes.DaysWorked
                 iDays = jab.UnpaidDaysWorked
             Case JobPayGrade.PayTypes.HoursWorked
                 iHours = jab.UnpaidHoursWorked
-            Case JobPayGrade.PayTypes.Custom
+            Case JobPayGrade.PayTypes.MonthsOverrideable
                 ' -1 means no unpaid days were entered, so the assigned days across all
                 ' assignments are used instead.
                 If jab.UnpaidDaysWorked <> -1 Then

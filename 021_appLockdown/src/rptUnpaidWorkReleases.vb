@@ -31,7 +31,7 @@ Public Class rptUnpaidWorkReleases
             For Each mSignout As WorkSignouts In _WorkSignouts
                 ' Loads both the resident and the employer into _Entities, e.g. "(12,34)", so
                 ' Detail_Format can look them up by ID without another query.
-                _Entities.DBFind(False, FinancialEntityList.DBFindEnum.ByUniqueIdentifier, "(" & mSignout.EntityID & "," & mSignout.EmployerEntityID & ")")
+                _Entities.DBFind(False, FinancialEntityList.DBFindEnum.EntityIDList, "(" & mSignout.EntityID & "," & mSignout.EmployerEntityID & ")")
             Next
         End Set
     End Property

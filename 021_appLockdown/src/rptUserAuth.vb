@@ -70,7 +70,7 @@ Public Class rptUserAuth
         If _iPageNumber = 0 Then
             PageHeader.Visible = True
         Else
-            PageHeader.Visible = UserOptions.ShowReportHeaderFooter()
+            PageHeader.Visible = GlobalSettings.UserOptions.ShowReportHeaderFooter()
         End If
 
         ' From page 2 the title repeats here, since page 1 shows it in the report header.

@@ -55,7 +55,7 @@ Public Class rptUserBilling
             ' this enumerator, never the list itself.
             _TransactionEnumerator = _Transactions.GetEnumerator
 
-            _Users.DBFind(UserList.DBFindEnum.UserID, 0)
+            _Users.DBFind(UserList.DBFindEnum.ByUserID, 0)
 
         End Set
     End Property
@@ -101,7 +101,7 @@ Public Class rptUserBilling
 
         ' All entities are loaded once per run, and Detail_Format resolves account names from this
         ' list instead of querying per row.
-        _AllEntities.DBFind(True, FinancialEntityList.DBFindEnum.FinancialEntityID, 0)
+        _AllEntities.DBFind(True, FinancialEntityList.DBFindEnum.All, 0)
     End Sub
 
     Private Sub PageHeader_Format(sender As Object, e As EventArgs) Handles PageHeader.Format

@@ -150,7 +150,7 @@ Public Class rptVendingLocations
             _VendLocation = _LocationEnumerator.Current
             ' When no product matches the ProductID, _VendProduct is Nothing and the row prints as
             ' UNKNOWN PRODUCT. Products must be filled before the report runs.
-            _VendProduct = Me.Products.Find(ProductList.FindEnum.ProductID, _VendLocation.ProductID)
+            _VendProduct = Me.Products.Find(ProductList.FindEnum.ByProductID, _VendLocation.ProductID)
         Else
             eArgs.EOF = True
             ' Clearing the location makes Detail_Format hide the row that ActiveReports formats

@@ -150,7 +150,7 @@ Public Class rptWisconsinBondingCR203
                 ' parent. The shared list is reloaded for each one. Empty and repeated names are
                 ' skipped, and only the first address found is kept.
                 If _Trans.OrigTransactionID <> 0 AndAlso _Trans.ParentTransactionID <> 0 Then
-                    _BondPaymentDetails.DBFind(True, TransactionDetailList.DBFindEnum.ParentTransID, _Trans.ParentTransactionID)
+                    _BondPaymentDetails.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, _Trans.ParentTransactionID)
                     If Not _BondPaymentDetails Is Nothing Then
                         If Not depositorNames.Contains(_BondPaymentDetails(0).DepositorName) AndAlso
                             _BondPaymentDetails(0).DepositorName <> "" Then

@@ -41,7 +41,7 @@ Public Class srptAllBondAgencyPayments
             _BondTrans = _BondEnumerator.Current
             ' The payer name comes from the transaction's primary entity, looked up again for each
             ' row.
-            _BondEntities.DBFind(True, FinancialEntityList.DBFindEnum.FindByEntityid, _BondTrans.PrimaryEntityID)
+            _BondEntities.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _BondTrans.PrimaryEntityID)
             _BondEntity = _BondEntities.Item(0)
         Else
             eArgs.EOF = True

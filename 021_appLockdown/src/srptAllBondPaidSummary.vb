@@ -117,7 +117,7 @@ Public Class srptAllBondPaidSummary
         _iPageNumber = 0
         ' Bondsmen are loaded once for the whole run, and AddTransactions looks up payer names
         ' from this list.
-        _Bondsmen.DBFind(True, FinancialEntityList.DBFindEnum.ByEntityGroupID, FinancialEntity.EntityGroupEnum.BondsmanEntity)
+        _Bondsmen.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Bondsman)
 
     End Sub
 
@@ -209,11 +209,11 @@ Public Class srptAllBondPaidSummary
                 'get bail forfeit amount paid
                 BondPayments.DBFind(True, TransactionList.DBFindEnum.ByBondPaymentDate, 0, 0, _CurrentDate.Date, _
                         MaxDayDate(_CurrentDate))
-                AddTransactions.DBFind(True, TransactionList.DBFindEnum.ByTypeDate, Transaction.TransactionType.BondsmanPayment, 0, _CurrentDate.Date, _
+                AddTransactions.DBFind(True, TransactionList.DBFindEnum.TransactionsByTypeEntityDate, Transaction.TransactionType.BondsmanBondPay, 0, _CurrentDate.Date, _
                         MaxDayDate(_CurrentDate))
 
                 'find transactions and details for bond ids gotten from payment transactions
-                BondTransaction.DBFind(True, TransactionList.DBFindEnum.ByParentTransactionIDList, BondPayments.BuildParentTransIDList)
+                BondTransaction.DBFind(True, TransactionList.DBFindEnum.TransactionIDInList, BondPayments.BuildParentTransIDList)
                 tmpTransactions = New TransactionList
                 tmpTransactions.DBFind(True, TransactionList.DBFindEnum.ByBillTypeDate, Transaction.BillTypeEnum.BondFee, 0, _CurrentDate.Date, _
                         MaxDayDate(_CurrentDate))
@@ -245,9 +245,9 @@ Public Class srptAllBondPaidSummary
                     sb.Append(i)
                 Next
                 sb.Append(")")
-                tl.DBFind(True, TransactionList.DBFindEnum.ByIDList, sb.ToString)
+                tl.DBFind(True, TransactionList.DBFindEnum.TransactionIDInList, sb.ToString)
                 tl.LoadDetailList()
-                _Inmates.DBFind(True, FinancialEntityList.DBFindEnum.ByTransactionIDList, tl.BuildPrimaryEntityIDList)
+                _Inmates.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, tl.BuildPrimaryEntityIDList)
                 ' The filter is applied before GetLockedEnumerator, so only this agency's bonds
                 ' are printed for the day.
                 If _AgencyID <> 0 Then
@@ -290,7 +290,7 @@ Public Class srptAllBondPaidSummary
                             ' its own by ID.
                             If bond Is Nothing Then
                                 Dim trans As New TransactionList
-                                trans.DBFind(True, TransactionList.DBFindEnum.ByID, t.ParentTransactionID)
+                                trans.DBFind(True, TransactionList.DBFindEnum.TransactionByID, t.ParentTransactionID)
                                 bond = trans(0)
                             End If
                             If bond.Type = 1000 Then

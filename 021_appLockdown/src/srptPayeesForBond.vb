@@ -323,7 +323,7 @@ Public Class srptPayeesForBond
             For Each Trans As Transaction In tmpTransactions
                 ' Every linked bond transaction adds its payments to the same list, and the
                 ' enumerator then walks that list.
-                _AddTransactions.DBFind(False, TransactionList.DBFindEnum.Find_ParentTransactionID, Trans.TransactionID)
+                _AddTransactions.DBFind(False, TransactionList.DBFindEnum.ChildTransactions, Trans.TransactionID)
             Next
 
             _AddTransactions.LoadDetailList()
@@ -359,7 +359,7 @@ Public Class srptPayeesForBond
             ' record.
             If _AddTrans.ParentTransactionID = 0 Then
                 'No parent transaction - Resident update
-                _Residents.DBFind(True, FinancialEntityList.DBFindEnum.Find_ByFinancialID, _AddTrans.PrimaryEntityID)
+                _Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _AddTrans.PrimaryEntityID)
                 Dim tmpFinEntity As FinancialEntity = _Residents.Find(_AddTrans.PrimaryEntityID)
 
                 lblReceiptNum.Text = ""
@@ -403,7 +403,7 @@ Public Class srptPayeesForBond
             _AddTrans = _AddTransEnumerator.Current
 
             'Fetch Banking Fee Amount
-            _AddChildren.DBFind(True, TransactionList.DBFindEnum.Find_ChildTransactionID, _AddTrans.TransactionID)
+            _AddChildren.DBFind(True, TransactionList.DBFindEnum.ChildTransactions, _AddTrans.TransactionID)
 
             ' Reset for each row so one payment's fees don't carry into the next.
             _AddBankingFeeAmount = 0
@@ -411,7 +411,7 @@ Public Class srptPayeesForBond
             For Each ChildTrans As Transaction In _AddChildren
                 ' Only type 4000 child transactions posted to this cash drawer's banking fee fund
                 ' count as fees. The drawer comes from the list loaded in ReportStart.
-                If ChildTrans.Type = 4000 AndAlso ChildTrans.SecEntityID = _CashDrawers.Find(CashDrawerList.FindEnum.Find_ByCashDrawerID, _AddTrans.CashDrawerID).BankingFeeFundID Then
+                If ChildTrans.Type = 4000 AndAlso ChildTrans.SecEntityID = _CashDrawers.Find(CashDrawerList.FindEnum.ByID, _AddTrans.CashDrawerID).BankingFeeFundID Then
                     _AddBankingFeeAmount += ChildTrans.WriteAmount
                 End If
             Next
@@ -419,11 +419,11 @@ Public Class srptPayeesForBond
             ' With no parent, the detail is keyed by the payment's own ID, otherwise by the
             ' parent's. Detail_Format splits rows on the same test.
             If _AddTrans.ParentTransactionID = 0 Then
-                _TransDetails.DBFind(True, TransactionDetailList.DBFindEnum.Find_ChildTransactionID, _AddTrans.TransactionID)
-                _TransDetail = _TransDetails.Find(TransactionDetailList.FindEnum.Find_ByTransactionID, _AddTrans.TransactionID)
+                _TransDetails.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, _AddTrans.TransactionID)
+                _TransDetail = _TransDetails.Find(TransactionDetailList.FindEnum.ByTransactionID, _AddTrans.TransactionID)
             Else
-                _TransDetails.DBFind(True, TransactionDetailList.DBFindEnum.Find_ChildTransactionID, _AddTrans.ParentTransactionID)
-                _TransDetail = _TransDetails.Find(TransactionDetailList.FindEnum.Find_ByTransactionID, _AddTrans.ParentTransactionID)
+                _TransDetails.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, _AddTrans.ParentTransactionID)
+                _TransDetail = _TransDetails.Find(TransactionDetailList.FindEnum.ByTransactionID, _AddTrans.ParentTransactionID)
             End If
         Else
             eArgs.EOF = True
@@ -433,7 +433,7 @@ Public Class srptPayeesForBond
     Private Sub srptPayeesForBond_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         ' Active cash drawers are loaded once here, before any FetchData needs them for the fee
         ' lookup.
-        _CashDrawers.DBFind(CashDrawerList.DBFindEnum.Find_Active, 0)
+        _CashDrawers.DBFind(CashDrawerList.DBFindEnum.AllActive, 0)
     End Sub
 
     Private Sub PageFooter_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageFooter.Format

@@ -422,7 +422,7 @@ Public Class srptPayeesForBondNew
             TempTransactions.DBFind(True, TransactionList.DBFindEnum.FindBondAddsByParentTransactionID, _Bond.TransactionID)
             ' Each bond add is reloaded by its own ID into the list the report prints.
             For Each tempAdd As Transaction In TempTransactions
-                _AddTransactions.DBFind(False, TransactionList.DBFindEnum.FindByTransactionID, tempAdd.TransactionID)
+                _AddTransactions.DBFind(False, TransactionList.DBFindEnum.TransactionByID, tempAdd.TransactionID)
             Next
             _AddTransactions.LoadDetailList()
             ' FetchData walks this enumerator, so Bond must be set before the report runs.
@@ -445,7 +445,7 @@ Public Class srptPayeesForBondNew
         ' receipt or depositor to show.
         If _AddTrans.ParentTransactionID = 0 Then
 
-            _Residents.DBFind(True, FinancialEntityList.DBFindEnum.FindByPrimaryEntityID, _AddTrans.PrimaryEntityID)
+            _Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _AddTrans.PrimaryEntityID)
             Dim ResidentEntity As FinancialEntity
             ResidentEntity = _Residents.Find(_AddTrans.PrimaryEntityID)
 
@@ -502,15 +502,15 @@ Public Class srptPayeesForBondNew
             eArgs.EOF = False
             _AddTrans = _AddTransEnumerator.Current
             'get children banking fees trans for each add trans
-            _AddChildren.DBFind(True, TransactionList.DBFindEnum.FindByParentTransactionID, _AddTrans.TransactionID)
+            _AddChildren.DBFind(True, TransactionList.DBFindEnum.ChildTransactions, _AddTrans.TransactionID)
             ' Reset for each add so one row's fees never carry into the next row's net amount.
             _AddBankingFeeAmount = 0
             For Each Child As Transaction In _AddChildren
-                If Child.Type = TransactionType.OneTimeExp Then
+                If Child.Type = libLockdown.Transaction.TransactionType.OneTimeExp Then
                     ' A child counts as a banking fee only if it is a one-time expense posted to
                     ' the banking-fee fund of the cash drawer the add went through. This relies on
                     ' the drawers loaded in ReportStart, which runs before any FetchData.
-                    If Child.SecEntityID = _CashDrawers.Find(CashDrawerList.FindEnum.FindByID, _AddTrans.CashDrawerID).BankingFeeFundID Then
+                    If Child.SecEntityID = _CashDrawers.Find(CashDrawerList.FindEnum.ByID, _AddTrans.CashDrawerID).BankingFeeFundID Then
                         _AddBankingFeeAmount += Child.WriteAmount
                     End If
 
@@ -519,11 +519,11 @@ Public Class srptPayeesForBondNew
             ' An add with no parent has its details stored under its own ID. Otherwise the details
             ' sit on the parent, whose ID is also the receipt number.
             If _AddTrans.ParentTransactionID = 0 Then
-                _TransDetails.DBFind(True, TransactionDetailList.DBFindEnum.FindByTransactionID, _AddTrans.TransactionID)
-                _TransDetail = _TransDetails.Find(TransactionDetailList.FindEnum.FindByTransactionID, _AddTrans.TransactionID)
+                _TransDetails.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, _AddTrans.TransactionID)
+                _TransDetail = _TransDetails.Find(TransactionDetailList.FindEnum.ByTransactionID, _AddTrans.TransactionID)
             Else
-                _TransDetails.DBFind(True, TransactionDetailList.DBFindEnum.FindByTransactionID, _AddTrans.ParentTransactionID)
-                _TransDetail = _TransDetails.Find(TransactionDetailList.FindEnum.FindByTransactionID, _AddTrans.ParentTransactionID)
+                _TransDetails.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, _AddTrans.ParentTransactionID)
+                _TransDetail = _TransDetails.Find(TransactionDetailList.FindEnum.ByTransactionID, _AddTrans.ParentTransactionID)
             End If
         Else
             eArgs.EOF = True
@@ -532,7 +532,7 @@ Public Class srptPayeesForBondNew
 
 
     Private Sub srptPayeesForBond_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
-        _CashDrawers.DBFind(CashDrawerList.DBFindEnum.FindAll, 0)
+        _CashDrawers.DBFind(CashDrawerList.DBFindEnum.All, 0)
     End Sub
 
     Private Sub PageFooter_Format(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PageFooter.Format

@@ -262,12 +262,12 @@ Public Class srptResDebtAttachment
             ' below.
             _TotalAmount += _Transaction.WriteAmount
 
-            If _Transaction.Type = TransactionType.BillPayment Then
+            If _Transaction.Type = libLockdown.Transaction.TransactionType.BillPayment Then
                 ' Unpaid share of a payment, e.g. written 100 and cleared 60 leaves 40.
                 tmpInt = CInt(_Transaction.WriteAmount - _Transaction.ClrAmount)
                 lblBillCollected.Text = MoneyFormat(_Transaction.ClrAmount)
                 _TotalCollected += _Transaction.ClrAmount
-            ElseIf _Transaction.Type = TransactionType.AdjustDebtService Then
+            ElseIf _Transaction.Type = libLockdown.Transaction.TransactionType.AdjustDebtService Then
                 ' A debt-service adjustment counts as fully unpaid and adds nothing to collected.
                 tmpInt = _Transaction.WriteAmount
                 lblBillCollected.Text = MoneyFormat(0)

@@ -548,27 +548,27 @@ Partial Public Class ucAccountFind
             If IsActive And Not Me._DisplayInactive Then
                 If Me._DisplayMerged Then
                     If Me._FuzzySearch Then
-                        Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.NameFuzzy_and_ActiveStatus_MergeStatus, vstrNameSearch, libLockdown.FinancialEntity.EntityGroupEnum.Employer)
+                        Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.NameActiveOnlyLikeMergeFuzzy, vstrNameSearch, libLockdown.FinancialEntity.EntityGroupEnum.Employer)
                     Else
-                        Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.Name_and_ActiveStatus_MergeStatus, vstrNameSearch, libLockdown.FinancialEntity.EntityGroupEnum.Employer)
+                        Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.NameActiveOnlyLikeMerge, vstrNameSearch, libLockdown.FinancialEntity.EntityGroupEnum.Employer)
                     End If
                 Else
                     If Me._FuzzySearch Then
-                        Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.NameFuzzy_and_ActiveStatus, vstrNameSearch, libLockdown.FinancialEntity.EntityGroupEnum.Employer)
+                        Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.NameActiveOnlyLikeFuzzy, vstrNameSearch, libLockdown.FinancialEntity.EntityGroupEnum.Employer)
                     Else
-                        Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.Name_and_ActiveStatus, vstrNameSearch, libLockdown.FinancialEntity.EntityGroupEnum.Employer)
+                        Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.NameActiveOnlyLike, vstrNameSearch, libLockdown.FinancialEntity.EntityGroupEnum.Employer)
                     End If
                 End If
             Else
                 If Me._DisplayMerged Then
                     If Me._FuzzySearch Then
-                        Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.NameFuzzy_and_MergeStatus, vstrNameSearch, libLockdown.FinancialEntity.EntityGroupEnum.Employer)
+                        Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.NameAllLikeMergeFuzzy, vstrNameSearch, libLockdown.FinancialEntity.EntityGroupEnum.Employer)
                     Else
-                        Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.Name_and_MergeStatus, vstrNameSearch, libLockdown.FinancialEntity.EntityGroupEnum.Employer)
+                        Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.NameAllLikeMerge, vstrNameSearch, libLockdown.FinancialEntity.EntityGroupEnum.Employer)
                     End If
                 Else
                     If Me._FuzzySearch Then
-                        Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.NameFuzzy, vstrNameSearch, libLockdown.FinancialEntity.EntityGroupEnum.Employer)
+                        Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.NameAllLikeFuzzy, vstrNameSearch, libLockdown.FinancialEntity.EntityGroupEnum.Employer)
                     Else
                         Entities.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityName, vstrNameSearch, libLockdown.FinancialEntity.EntityGroupEnum.Employer)
                     End If
@@ -649,7 +649,7 @@ Partial Public Class ucAccountFind
         ' it stays Nothing and is passed on as is.
         If Not Me._bShowAllAccounts Then
             Restrictions = New libLockdown.RestrictionList
-            Restrictions.dbfind(libLockdown.RestrictionList.DBFindEnum.EntityID, libLockdown.Globals.GlobalSettings.UserOptions.PrimaryResidentRestriction)
+            Restrictions.dbfind(libLockdown.RestrictionList.DBFindEnum.ByID, libLockdown.Globals.GlobalSettings.UserOptions.PrimaryResidentRestriction)
         End If
 
         Me._bSearchNeeded = False
@@ -724,9 +724,9 @@ Partial Public Class ucAccountFind
                 If IsNumeric(vstrIDSearch) AndAlso Not (vstrIDSearch.Length <> vstrIDSearch.Trim("."c).Length OrElse vstrIDSearch.Length <> vstrIDSearch.Trim("$"c).Length) Then
 
                     If Me._bAllowAllIDSearches Then
-                        Residents.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.ResidentEntityID, vstrIDSearch) 'get all accounts for resident
+                        Residents.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityID, vstrIDSearch) 'get all accounts for resident
                     Else
-                        Residents.DBFindByRestriction(True, libLockdown.FinancialEntityList.DBFindEnum.ResidentEntityID, vstrIDSearch, , , Restrictions)
+                        Residents.DBFindByRestriction(True, libLockdown.FinancialEntityList.DBFindEnum.EntityID, vstrIDSearch, Nothing, Nothing, Restrictions)
                     End If
 
                 End If
@@ -740,7 +740,7 @@ Partial Public Class ucAccountFind
                 If Me._bAllowAllIDSearches Then
                     Residents.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.Alt_ID, vstrIDSearch)
                 Else
-                    Residents.DBFindByRestriction(True, libLockdown.FinancialEntityList.DBFindEnum.Alt_ID, vstrIDSearch, , , Restrictions)
+                    Residents.DBFindByRestriction(True, libLockdown.FinancialEntityList.DBFindEnum.Alt_ID, vstrIDSearch, Nothing, Nothing, Restrictions)
                 End If
                 If Residents.Count < 1 Then
                     If libLockdown.Globals.GlobalSettings.UserOptions.ResidentAdvancedEntrySearch() Then
@@ -752,7 +752,7 @@ Partial Public Class ucAccountFind
                             Else
                                 vstrAdvancedSearchString = "%" & vstrIDSearch
                             End If
-                            Residents.DBFindByRestriction(True, libLockdown.FinancialEntityList.DBFindEnum.ResidentNumber_Like_Advanced, vstrAdvancedSearchString, , , Restrictions)
+                            Residents.DBFindByRestriction(True, libLockdown.FinancialEntityList.DBFindEnum.SSNAdvanced, vstrAdvancedSearchString, Nothing, Nothing, Restrictions)
                         End If
                     End If
 
@@ -760,7 +760,7 @@ Partial Public Class ucAccountFind
             End If
             ' Users without the access flag see only active rows from an ID search. Results are
             ' sorted by last then first name.
-            If Not libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.IncludeInactiveResidentsInTheAccountFind) Then
+            If Not libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.ViewClosedAccounts) Then
                 'Only search active sessions if the user is not allowed (in term of access flag)
                 Residents.ActivateFilter("IsActive = True", "LastName ASC, FirstName ASC", DataViewRowState.CurrentRows)
             Else
@@ -773,30 +773,30 @@ Partial Public Class ucAccountFind
                 If IsActive And Not Me._DisplayInactive Then
                     If Me._DisplayMerged Then
                         If Me._FuzzySearch Then
-                            Residents.DBFindByRestriction(True, libLockdown.FinancialEntityList.DBFindEnum.NameFuzzy_and_ActiveStatus_MergeStatus_Alt_ResidentOnly, vstrNameSearch, , , Restrictions)
+                            Residents.DBFindByRestriction(True, libLockdown.FinancialEntityList.DBFindEnum.LastNameActiveOnlyLikeMergeFuzzy, vstrNameSearch, Nothing, Nothing, Restrictions)
                         Else
-                            Residents.DBFindByRestriction(True, libLockdown.FinancialEntityList.DBFindEnum.Name_and_ActiveStatus_MergeStatus_ResidentOnly, vstrNameSearch, , ,
+                            Residents.DBFindByRestriction(True, libLockdown.FinancialEntityList.DBFindEnum.LastNameActiveOnlyLikeMerge, vstrNameSearch, Nothing, Nothing,
                                     Restrictions)
                         End If
                     Else
                         If Me._FuzzySearch Then
-                            Residents.DBFindByRestriction(True, libLockdown.FinancialEntityList.DBFindEnum.NameFuzzy_and_ActiveStatus_ResidentOnly, vstrNameSearch, , , Restrictions)
+                            Residents.DBFindByRestriction(True, libLockdown.FinancialEntityList.DBFindEnum.LastNameActiveOnlyLikeFuzzy, vstrNameSearch, Nothing, Nothing, Restrictions)
                         Else
-                            Residents.DBFindByRestriction(True, libLockdown.FinancialEntityList.DBFindEnum.Name_and_ActiveStatus_ResidentOnly, vstrNameSearch, , , Restrictions)
+                            Residents.DBFindByRestriction(True, libLockdown.FinancialEntityList.DBFindEnum.LastNameActiveOnlyLike, vstrNameSearch, Nothing, Nothing, Restrictions)
                         End If
                     End If
                 Else
                     If Me._DisplayMerged Then
                         If Me._FuzzySearch Then
-                            Residents.DBFindByRestriction(True, libLockdown.FinancialEntityList.DBFindEnum.NameFuzzy_and_MergeStatus_ResidentOnly, vstrNameSearch, , , Restrictions)
+                            Residents.DBFindByRestriction(True, libLockdown.FinancialEntityList.DBFindEnum.LastNameAllLikeMergeFuzzy, vstrNameSearch, Nothing, Nothing, Restrictions)
                         Else
-                            Residents.DBFindByRestriction(True, libLockdown.FinancialEntityList.DBFindEnum.Name_and_MergeStatus_ResidentOnly, vstrNameSearch, , , Restrictions)
+                            Residents.DBFindByRestriction(True, libLockdown.FinancialEntityList.DBFindEnum.LastNameAllLikeMerge, vstrNameSearch, Nothing, Nothing, Restrictions)
                         End If
                     Else
                         If Me._FuzzySearch Then
-                            Residents.DBFindByRestriction(True, libLockdown.FinancialEntityList.DBFindEnum.NameFuzzy_ResidentOnly, vstrNameSearch, , , Restrictions)
+                            Residents.DBFindByRestriction(True, libLockdown.FinancialEntityList.DBFindEnum.LastNameAllLikeFuzzy, vstrNameSearch, Nothing, Nothing, Restrictions)
                         Else
-                            Residents.DBFindByRestriction(True, libLockdown.FinancialEntityList.DBFindEnum.Name_ResidentOnly, vstrNameSearch, , , Restrictions)
+                            Residents.DBFindByRestriction(True, libLockdown.FinancialEntityList.DBFindEnum.LastNameAllLike, vstrNameSearch, Nothing, Nothing, Restrictions)
                         End If
                     End If
                 End If
@@ -836,7 +836,7 @@ Partial Public Class ucAccountFind
             End If
         ElseIf Residents.Count < 1 Then
             ' Inactive residents are retried only for users holding the access flag.
-            If IsActive = True AndAlso libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.IncludeInactiveResidentsInTheAccountFind) Then
+            If IsActive = True AndAlso libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.ViewClosedAccounts) Then
                 'no accounts right now...try looking for inactive residents
                 Me.FindResident(SearchField, False, AutoSelect)
             Else
@@ -911,19 +911,19 @@ Partial Public Class ucAccountFind
                 ' to all. Otherwise the user must have that ID, belong to that group, or hold the
                 ' bypass flag. The gift-card fund is dropped when excluded.
                 For vintFund = Me._Funds.Count - 1 To 0 Step -1
-                    If (Not Me._Funds.Item(vintFund).AllowedUserId = 0 AndAlso ((libLockdown.Globals.GlobalSettings.CurrentUser.UserID <> Me._Funds.Item(vintFund).AllowedUserId) And (Not libLockdown.Globals.GlobalSettings.CurrentUser.BelongsToGroup(Me._Funds.Item(vintFund).AllowedUserId))) AndAlso Not libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.ViewableAccountBypass)) _
+                    If (Not Me._Funds.Item(vintFund).AllowedUserId = 0 AndAlso ((libLockdown.Globals.GlobalSettings.CurrentUser.UserID <> Me._Funds.Item(vintFund).AllowedUserId) And (Not libLockdown.Globals.GlobalSettings.CurrentUser.BelongsToGroup(Me._Funds.Item(vintFund).AllowedUserId))) AndAlso Not libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.IsAdmin)) _
                         OrElse (Me._Funds.Item(vintFund).EntityID = libLockdown.Globals.GlobalSettings.UserOptions.GiftCardEntityID AndAlso Me._bExcludeGiftCardFund) Then
                         Me._Funds.RemoveRow(Me._Funds.Item(vintFund).DataRow)
                     End If
                 Next
             End If
             If Me._bShowDebitFunds Then
-                Me._Funds.DBFind(False, libLockdown.FinancialEntityList.DBFindEnum.Debit_Fund_Entity_Group_SubGroup, libLockdown.FinancialEntity.EntityGroupEnum.SiteFund, libLockdown.FinancialEntity.FundSubGroups.DebitFunds)
+                Me._Funds.DBFind(False, libLockdown.FinancialEntityList.DBFindEnum.EntityGroupAndSubGroup, libLockdown.FinancialEntity.EntityGroupEnum.SiteFund, libLockdown.FinancialEntity.FundSubGroups.DebitAgency)
             End If
 
             If Me._bShowEmployers Then
                 Me.SortStyle = Infragistics.Win.ValueListSortStyle.Ascending
-                Me._Funds.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.Name_and_EntityGroup_Employers, libLockdown.FinancialEntity.EntityGroupEnum.Employer)
+                Me._Funds.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityGroup, libLockdown.FinancialEntity.EntityGroupEnum.Employer)
             End If
 
             If Me._bShowBondsmen Then
@@ -984,7 +984,7 @@ Partial Public Class ucAccountFind
                         Me._bShowResidents) OrElse _
                     (Entity.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.SiteFund AndAlso Me._bShowSiteFunds) OrElse _
                     (Entity.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.SiteFund AndAlso Me._bShowBondSiteFunds) OrElse _
-                    (Entity.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.SiteFund AndAlso Entity.ResidentSubGroup = libLockdown.FinancialEntity.ResidentSubGroups.DebitFunds AndAlso Me._bShowDebitFunds) OrElse _
+                    (Entity.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.SiteFund AndAlso Entity.ResidentSubGroup = libLockdown.FinancialEntity.FundSubGroups.DebitAgency AndAlso Me._bShowDebitFunds) OrElse _
                     (Entity.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Employer AndAlso Me._bShowEmployers) OrElse _
                     (Entity.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Bondsman AndAlso Me._bShowBondsmen)) _
                     AndAlso ((Entity.IsActive Or Me._DisplayInactive) Or SearchType = SearchType.ByID) Then
@@ -992,20 +992,20 @@ Partial Public Class ucAccountFind
                     vbitm = New ValueListItem
                     If Entity.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Resident Then
                         Select Case libLockdown.Globals.GlobalSettings.UserOptions.ResidentSearchFormat
-                            Case libLockdown.UserOptions.ResidentSearchFormatEnum.IDLastNameCommaFirstName
+                            Case libLockdown.UserOptions.ResidentSearchFormatEnum.DefaultFormat
                                 vbitm.DisplayText = Entity.DisplayNameID
-                            Case libLockdown.UserOptions.ResidentSearchFormatEnum.LastNameCommaFirstName
+                            Case libLockdown.UserOptions.ResidentSearchFormatEnum.FullIDAndName
                                 vbitm.DisplayText = Entity.DisplayNameID
-                            Case libLockdown.UserOptions.ResidentSearchFormatEnum.LastNameCommaFirstNameBirthday
+                            Case libLockdown.UserOptions.ResidentSearchFormatEnum.FullIDNameAndBirthDay
                                 ' A birthday on or before 1/1/1900 is treated as missing and not
                                 ' shown.
                                 If Entity.Birthday > CDate("1/1/1900") Then
-                                    vbitm.DisplayText = Entity.DisplayNameID & " : " & Format(Entity.Birthday, "MM/dd/yy")
+                                    vbitm.DisplayText = Entity.DisplayNameID & " : " & Microsoft.VisualBasic.Format(Entity.Birthday, "MM/dd/yy")
                                 Else
                                     vbitm.DisplayText = Entity.DisplayNameID
                                 End If
 
-                            Case libLockdown.UserOptions.ResidentSearchFormatEnum.ResidentNumberLastNameFirstName
+                            Case libLockdown.UserOptions.ResidentSearchFormatEnum.BookingIDAndName
                                 vbitm.DisplayText = Entity.DisplayBookingID()
                         End Select
                         vblnAdd = True

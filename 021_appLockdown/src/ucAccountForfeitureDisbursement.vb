@@ -72,7 +72,7 @@ Public Class ucAccountForfeitureDisbursement
         Dim BankAcctList As New BankAccountList
         Dim counter As Long = 0
 
-        BankAcctList.DBFind(BankAccountList.DBFindEnum.DBFindBankByCDNum, "0")
+        BankAcctList.DBFind(BankAccountList.DBFindEnum.All, "0")
 
         cmbBankAccount.Items.Clear()
         cmbBankAccount.Visible = True
@@ -279,7 +279,7 @@ Public Class ucAccountForfeitureDisbursement
                                                                "",
                                                                "",
                                                                False,
-                                                               Transaction.CheckTypes.FORFEIT)
+                                                               Transaction.CheckTypes.AccountForfeitureCheck)
 
             'with the new trans id, update the transaction details table
             Dim TransList As New TransactionList
@@ -293,13 +293,13 @@ Public Class ucAccountForfeitureDisbursement
             TransList.ActivateFilter(String.Format("SecEntityID = {0}", ForfeitureFund.EntityID), "")
 
             Dim TranDetailList As New TransactionDetailList
-            TranDetailList.DBFind(TransList, TransactionDetailList.DBFindListEnum.DBFindTransactionDetailListIDParent)
+            TranDetailList.DBFind(TransList, TransactionDetailList.DBFindListEnum.ByTransactionID)
 
             Dim TransDetail As TransactionDetail = New TransactionDetail
             Dim SelectedTransaction As Transaction
 
             For Each SelectedTransaction In TransList
-                TransDetail = TranDetailList.Find(TransactionDetailList.FindEnum.FindByParentID,
+                TransDetail = TranDetailList.Find(TransactionDetailList.FindEnum.ByTransactionID,
                                                   SelectedTransaction.TransactionID)
 
                 TransDetail.DisburseTransactionID = TransactionID

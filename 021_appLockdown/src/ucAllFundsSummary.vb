@@ -32,7 +32,7 @@ Public Class ucAllFundsSummary
     Public Sub Start()
         ' Without this permission the Save button is hidden, and the key handler does not reopen
         ' edit mode.
-        If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.eEditCollectionSettings) Then
+        If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.SiteFundEdit) Then
             cmdSave.Visible = False
         End If
 
@@ -53,7 +53,7 @@ Public Class ucAllFundsSummary
             gridFunds1.SetDataBinding(noFunds, "", True)
             gridFunds1.EndUpdate()
 
-            sortedSiteFunds.DBFind(True, FinancialEntityList.DBFindEnum.eFindFundsByName, Nothing)
+            sortedSiteFunds.DBFind(True, FinancialEntityList.DBFindEnum.SiteFunds, Nothing)
 
             ' Rows are shown sorted by fund name.
             sortedSiteFunds.ActivateFilter("", "Name ASC", System.Data.DataViewRowState.CurrentRows)
@@ -78,37 +78,37 @@ Public Class ucAllFundsSummary
                 gridFunds1.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.ExitEditMode)
                 gridFunds1.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.AboveCell)
                 e.Handled = True
-                If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.eEditCollectionSettings) Then gridFunds1.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
+                If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.SiteFundEdit) Then gridFunds1.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
 
             Case Keys.Down
                 gridFunds1.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.ExitEditMode)
                 gridFunds1.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.BelowCell)
                 e.Handled = True
-                If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.eEditCollectionSettings) Then gridFunds1.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
+                If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.SiteFundEdit) Then gridFunds1.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
 
             Case Keys.Right
                 gridFunds1.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.ExitEditMode)
                 gridFunds1.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.NextCellByTab)
                 e.Handled = True
-                If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.eEditCollectionSettings) Then gridFunds1.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
+                If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.SiteFundEdit) Then gridFunds1.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
 
             Case Keys.Left
                 gridFunds1.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.ExitEditMode)
                 gridFunds1.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.PrevCellByTab)
                 e.Handled = True
-                If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.eEditCollectionSettings) Then gridFunds1.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
+                If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.SiteFundEdit) Then gridFunds1.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
 
             Case Keys.Enter
                 gridFunds1.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.ExitEditMode)
                 gridFunds1.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.NextCellByTab)
                 e.Handled = True
-                If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.eEditCollectionSettings) Then gridFunds1.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
+                If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.SiteFundEdit) Then gridFunds1.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
 
             Case Keys.Tab
                 gridFunds1.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.ExitEditMode)
                 gridFunds1.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.NextCellByTab)
                 e.Handled = True
-                If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.eEditCollectionSettings) Then gridFunds1.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
+                If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.SiteFundEdit) Then gridFunds1.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
 
         End Select
 
@@ -117,7 +117,7 @@ Public Class ucAllFundsSummary
             gridFunds1.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.ExitEditMode)
             gridFunds1.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.NextCellByTab)
             e.Handled = True
-            If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.eEditCollectionSettings) Then gridFunds1.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
+            If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.SiteFundEdit) Then gridFunds1.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode)
 
         End If
 

@@ -19,7 +19,7 @@ Public Class ucAllRepeatBillsSummary
         _RepeatBills.DBFind(SavedTransactionList.DBFindEnum.ByUserID, "")
         _RepeatBills.ActivateFilter("", "Name ASC", DataViewRowState.CurrentRows)
         ' Hide save button if access is denied
-        If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.atChangeTransactions) OrElse Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.atGlobalChanges) Then
+        If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.Billing) OrElse Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.Billing) Then
             cmdSave.Visible = False
         End If
         DisplayBills()

@@ -19,7 +19,7 @@ Partial Public Class ucAuditPrinting
     Dim _VoidedCheckListingBookingIDSelected As Boolean = False
     Private _dctCashDrawerInclude As New Hashtable
     Private _CashDrawerBindInProgress As Boolean = False
-    Private _DebtLetterMode As FinancialEntity.DebtLetterTypes = FinancialEntity.DebtLetterTypes.SecondLetter
+    Private _DebtLetterMode As FinancialEntity.DebtLetterTypes = FinancialEntity.DebtLetterTypes.Second
     Private _frmTransactionByCategory As New frmTransactionByCategory
 #End Region
 
@@ -78,7 +78,7 @@ Partial Public Class ucAuditPrinting
             If GlobalSettings.UserOptions.PaymentPlansEnabled = True Then
                 chkReprintDebtLetters.Visible = True
                 If GlobalSettings.UserOptions.DebtLetter2Enabled Then
-                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.SecondLetter
+                    _DebtLetterMode = FinancialEntity.DebtLetterTypes.Second
                     lblDebtLetterMode.Text = "Second Letter"
                 Else
                     _DebtLetterMode = FinancialEntity.DebtLetterTypes.MissedPayment

@@ -305,7 +305,7 @@ Partial Public Class ucAuditPrinting
                 End If
                 If NewSum Then
                     Dim act As New AccountList
-                    act.DBFind(True, AccountList.DBFindEnum.findAccountNumber, nmLedgerAccount.Value)
+                    act.DBFind(True, AccountList.DBFindEnum.AllByNumber, nmLedgerAccount.Value)
                     ' Rejected when no account matches, or when the number is 9000 or 9001, even
                     ' if those numbers exist.
                     If Not (act.Count <> 0 AndAlso nmLedgerAccount.Value <> 9000) OrElse nmLedgerAccount.Value = 9001 Then
@@ -424,7 +424,7 @@ Partial Public Class ucAuditPrinting
             If chkATMFeeReport.Checked Then
                 v = 62 'atm fee report
                 Dim _c As New libLockdown.CashDrawerList
-                _c.DBFind(CashDrawerList.DBFindEnum.findAllCashDrawers, 0)
+                _c.DBFind(CashDrawerList.DBFindEnum.All, 0)
                 Dim _t As New libLockdown.TransactionList
                 Dim _feeFundIDs As New ArrayList
                 ' Drawers with no fee fund (ID 0) are skipped. A fund shared by several drawers is
@@ -434,7 +434,7 @@ Partial Public Class ucAuditPrinting
                         Continue For
                     End If
                     ' The search covers only that fee fund within the chosen date range.
-                    _t.DBFind(True, TransactionList.DBFindEnum.findTransByFund, _c(_fe).BankingFeeFundID, 0, BeginDate, EndDate)
+                    _t.DBFind(True, TransactionList.DBFindEnum.ByEntityID_ALL, _c(_fe).BankingFeeFundID, 0, BeginDate, EndDate)
                     _t.ActivateFilter("", "DatePosted DESC", DataViewRowState.CurrentRows)
                     _feeFundIDs.Add(_c(_fe).BankingFeeFundID)
                     If _t.Count >= 1 Then
@@ -536,7 +536,7 @@ Partial Public Class ucAuditPrinting
 
         Dim _bankAccounts As New BankAccountList
         Dim _item As Infragistics.Win.ValueListItem
-        _bankAccounts.DBFind(BankAccountList.DBFindEnum.findActiveBankAccounts, "0")
+        _bankAccounts.DBFind(BankAccountList.DBFindEnum.All, "0")
         cmbBankAccount.Items.Clear()
         cmbBankAccount.Visible = True
 

@@ -31,7 +31,7 @@ Partial Public Class ucAuditPrinting
 
         newValueListItem = New Infragistics.Win.ValueListItem
         newValueListItem.DisplayText = "Bill Payment"
-        newValueListItem.DataValue = Transaction.TransactionType.BillPay
+        newValueListItem.DataValue = Transaction.TransactionType.BillPayment
         cmbTransactionTypes.Items.Add(newValueListItem)
 
         cmbTransactionTypes.SelectedIndex = 0
@@ -140,7 +140,7 @@ Partial Public Class ucAuditPrinting
         ' While this flag is set, CellChange does nothing, so values applied to cells during
         ' binding are not written back into _dctCashDrawerInclude.
         _CashDrawerBindInProgress = True
-        CashDrawerList1.DBFind(CashDrawerList.DBFindEnum.Active, 0)
+        CashDrawerList1.DBFind(CashDrawerList.DBFindEnum.AllActive, 0)
         ' Active drawers are listed by name in ascending order.
         CashDrawerList1.ActivateFilter("", "Name ASC", DataViewRowState.CurrentRows)
         For Each objCashDrawer As CashDrawer In CashDrawerList1
@@ -192,22 +192,22 @@ Partial Public Class ucAuditPrinting
         ' otherwise clicking changes nothing. Letter 2 goes to Letter 3 if enabled, or else to
         ' Missed Payment. Letter 3 goes to Missed Payment. Missed Payment, and any other mode, has
         ' no next step, so further clicks leave it unchanged.
-        If _DebtLetterMode = FinancialEntity.DebtLetterTypes.LETTER_1_BILLED_NO_PAYMENT Then  'Letter 1 -> Letter 2
+        If _DebtLetterMode = FinancialEntity.DebtLetterTypes.First Then  'Letter 1 -> Letter 2
             If boolDebtLetter2Enabled = True Then
                 lblDebtLetterMode.Text = "Second Letter"
-                _DebtLetterMode = FinancialEntity.DebtLetterTypes.LETTER_2_BILLED_NO_PAYMENT
+                _DebtLetterMode = FinancialEntity.DebtLetterTypes.Second
             End If
-        ElseIf _DebtLetterMode = FinancialEntity.DebtLetterTypes.LETTER_2_BILLED_NO_PAYMENT Then   'Letter 2 -> Letter 3
+        ElseIf _DebtLetterMode = FinancialEntity.DebtLetterTypes.Second Then   'Letter 2 -> Letter 3
             If boolDebtLetter3Enabled = True Then
                 lblDebtLetterMode.Text = "Third Letter"
-                _DebtLetterMode = FinancialEntity.DebtLetterTypes.LETTER_3_BILLED_NO_PAYMENT
+                _DebtLetterMode = FinancialEntity.DebtLetterTypes.Third
             Else
                 lblDebtLetterMode.Text = "Missed Payment"
-                _DebtLetterMode = FinancialEntity.DebtLetterTypes.LETTER_1_PAYMENT_MISSED
+                _DebtLetterMode = FinancialEntity.DebtLetterTypes.MissedPayment
             End If
-        ElseIf _DebtLetterMode = FinancialEntity.DebtLetterTypes.LETTER_3_BILLED_NO_PAYMENT Then    'Letter 3 -> Missed Payment
+        ElseIf _DebtLetterMode = FinancialEntity.DebtLetterTypes.Third Then    'Letter 3 -> Missed Payment
             lblDebtLetterMode.Text = "Missed Payment"
-            _DebtLetterMode = FinancialEntity.DebtLetterTypes.LETTER_1_PAYMENT_MISSED
+            _DebtLetterMode = FinancialEntity.DebtLetterTypes.MissedPayment
         End If
     End Sub
 

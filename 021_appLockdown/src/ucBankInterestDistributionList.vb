@@ -21,7 +21,7 @@ Public Class ucBankInterestDistributionList
     Private Sub LoadTransactionGrid()
         ' Needs a selected bank account. SelectedItem is Nothing when the cash drawer's account is
         ' not in the list and more than one account was loaded.
-        Transactions.DBFind(True, libLockdown.TransactionList.DBFindEnum.DBFindByDBAccountIDTransactionType, DirectCast(cmbBankAccount.SelectedItem.DataValue, libLockdown.BankAccount).BankAccountID)
+        Transactions.DBFind(True, libLockdown.TransactionList.DBFindEnum.BankInterestDistributionForBankAccountID, DirectCast(cmbBankAccount.SelectedItem.DataValue, libLockdown.BankAccount).BankAccountID)
     End Sub
 
     Private Sub BindTransactionGrid()
@@ -159,7 +159,7 @@ Public Class ucBankInterestDistributionList
         Dim tmpListItem As Infragistics.Win.ValueListItem
 
         ' load bank accounts
-        tmpBankAccounts.DBFind(BankAccountList.DBFindEnum.DBFindAssignable, "0", False)
+        tmpBankAccounts.DBFind(BankAccountList.DBFindEnum.All, "0", False)
 
         ' load the bank account combo
         cmbBankAccount.Items.Clear()

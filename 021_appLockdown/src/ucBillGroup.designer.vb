@@ -579,7 +579,7 @@ Partial Class ucBillGroup
         FinancialEntity1.DOCNumber = ""
         FinancialEntity1.DriversLicense = ""
         FinancialEntity1.EMType = ""
-        FinancialEntity1.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Unknown
+        FinancialEntity1.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Unspecified
         FinancialEntity1.EthnicCode = libLockdown.FinancialEntity.EthnicGroupEnum.Unspecified
         FinancialEntity1.EthnicCodeInt = 0
         FinancialEntity1.FederalID = ""
@@ -668,7 +668,7 @@ Partial Class ucBillGroup
         FinancialEntity2.DOCNumber = ""
         FinancialEntity2.DriversLicense = ""
         FinancialEntity2.EMType = ""
-        FinancialEntity2.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Unknown
+        FinancialEntity2.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Unspecified
         FinancialEntity2.EthnicCode = libLockdown.FinancialEntity.EthnicGroupEnum.Unspecified
         FinancialEntity2.EthnicCodeInt = 0
         FinancialEntity2.FederalID = ""

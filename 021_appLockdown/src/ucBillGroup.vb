@@ -42,7 +42,7 @@ Public Class ucBillGroup
 
         ' Disabled restrictions are skipped, and only transactional ones appear in the combo, in
         ' name order.
-        _Restrictions.DBFind(RestrictionList.DBFindEnum.FindAllExceptDisabled, 0)
+        _Restrictions.DBFind(RestrictionList.DBFindEnum.AllActive, 0)
         _Restrictions.ActivateFilter("", "Name ASC")
 
         For Each restric In _Restrictions
@@ -134,7 +134,7 @@ Public Class ucBillGroup
             Try
                 ' Only restrictions attached to the paying fund with NoBilling = 1 can block a
                 ' bill. An inactive restriction is filtered out below and blocks no one.
-                rfundList.DBFind(True, RestrictionFundList.DBFindEnum.FindByEntityID, UcBill1.PayEntity.EntityID)
+                rfundList.DBFind(True, RestrictionFundList.DBFindEnum.ByFundID, UcBill1.PayEntity.EntityID)
 
                 rfundList.ActivateFilter("NoBilling = 1")
                 If rfundList IsNot Nothing Then
@@ -143,7 +143,7 @@ Public Class ucBillGroup
                             TestRestriction.dbfind(True, RestrictionList.DBFindEnum.ByID, fund.RestrictionID)
                             TestRestriction.ActivateFilter("IsActive = TRUE")
                             If TestRestriction IsNot Nothing AndAlso TestRestriction.Count > 0 Then
-                                AssignList.DBFind(RestrictionAssignmentList.DBFindEnum.FindByRestrictID, TestRestriction.Item(0).RestrictionID)
+                                AssignList.DBFind(RestrictionAssignmentList.DBFindEnum.ByRestrictionIDActive, TestRestriction.Item(0).RestrictionID)
                                 rules.DBFind(True, RestrictionRuleList.DBFindEnum.ByRestrictionID, TestRestriction.Item(0).RestrictionID)
                                 If AssignList IsNot Nothing AndAlso rules IsNot Nothing Then
                                     For Each Ent In Residents
@@ -273,14 +273,14 @@ Public Class ucBillGroup
                 If chkAllowClosed.Checked Then
                     Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.EntityGroup, DirectCast(FinancialEntity.EntityGroupEnum.Resident, System.Enum), 0, 0, rList, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
                 Else
-                    Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.FindActivePlusNames, DirectCast(FinancialEntity.EntityGroupEnum.Resident, System.Enum), 0, 0, rList, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
+                    Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.ActiveGroup, DirectCast(FinancialEntity.EntityGroupEnum.Resident, System.Enum), 0, 0, rList, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
                 End If
             End If
             If restric.IsAutoAssign Then
                 If chkAllowClosed.Checked Then
                     Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.EntityGroup, DirectCast(FinancialEntity.EntityGroupEnum.Resident, System.Enum), 0, 0, rList, False, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation, True, True)
                 Else
-                    Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.FindActivePlusNames, DirectCast(FinancialEntity.EntityGroupEnum.Resident, System.Enum), 0, 0, rList, False, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation, True, True)
+                    Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.ActiveGroup, DirectCast(FinancialEntity.EntityGroupEnum.Resident, System.Enum), 0, 0, rList, False, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation, True, True)
                 End If
             End If
             BindResidentGrid()

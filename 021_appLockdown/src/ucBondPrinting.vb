@@ -107,7 +107,7 @@ Public Class ucBondPrinting
         End If
 
         Dim Trans As New libLockdown.TransactionList
-        Trans.DBFind(TransactionList.DBFindEnum.AccountTransactions, _Fund.EntityID, 0, _StartDate, _EndDate)
+        Trans.DBFind(TransactionList.DBFindEnum.ByEntityID_ALL, _Fund.EntityID, 0, _StartDate, _EndDate)
         ' Sorting newest first, TransactionID orders rows that share a DatePosted.
         Trans.ActivateFilter("TransactionType <> " & 13000L.ToString, "DatePosted DESC, TransactionID DESC")
 
@@ -131,8 +131,8 @@ Public Class ucBondPrinting
         Dim Trans As New TransactionList
         Dim Journal As New JournalList
         ' The journal is looked up by start date only. The end date does not limit it.
-        Journal.DBFind(JournalList.DBFindEnum.JournalByEntityID, _Fund.EntityID, _StartDate)
-        Trans.DBFind(TransactionList.DBFindEnum.AccountTransactions, _Fund.EntityID, 0, _StartDate, _EndDate)
+        Journal.DBFind(JournalList.DBFindEnum.ByEntityID, _Fund.EntityID, _StartDate)
+        Trans.DBFind(TransactionList.DBFindEnum.ByEntityID_ALL, _Fund.EntityID, 0, _StartDate, _EndDate)
         Trans.ActivateFilter("TransactionType <> " & 19300L.ToString & _
                              " AND TransactionType <> " & 19400L.ToString, _
                              "DatePosted DESC, TransactionID DESC")
@@ -307,10 +307,10 @@ Public Class ucBondPrinting
                             Dim Trans2 As New TransactionList
                             ' All agencies' records are fetched here, then kept only where
                             ' PrimaryEntityID matches the selected agency.
-                            TopTrans.DBFind(True, TransactionList.DBFindEnum.BondSweepFncomAll, 0, 0, _StartDate, _EndDate)
+                            TopTrans.DBFind(True, TransactionList.DBFindEnum.BondSweepChecks, 0, 0, _StartDate, _EndDate)
                             For Each t As Transaction In TopTrans
                                 If t.PrimaryEntityID = _Fund.EntityID Then
-                                    Trans.DBFind(False, TransactionList.DBFindEnum.BondSweepsByTransactionID, t.TransactionID)
+                                    Trans.DBFind(False, TransactionList.DBFindEnum.BondsSweptByCheckID, t.TransactionID)
                                 End If
                             Next
 

@@ -48,7 +48,7 @@ Public Class ucBondSweep
         ' This option decides whether the sweep uses bonds not yet swept or all active bonds. The
         ' details are then loaded for that same set.
         If libLockdown.Globals.GlobalSettings.UserOptions.BondClosedBeforePay Then
-            _Bonds.DBFind(True, libLockdown.TransactionList.DBFindEnum.BondsNotSwept, 0)
+            _Bonds.DBFind(True, libLockdown.TransactionList.DBFindEnum.BondsPaidUnswept, 0)
         Else
             _Bonds.DBFind(True, libLockdown.TransactionList.DBFindEnum.BondsActiveAll, 0)
         End If
@@ -144,7 +144,7 @@ Public Class ucBondSweep
             ' False.
             For Each row In Me.gridFunds.Rows
                 If _dctInclude(CLng(row.Cells("EntityID").Value)) Then
-                    Funds.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.ActiveEntitiesByID, row.Cells("EntityID").Value)
+                    Funds.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityID, row.Cells("EntityID").Value)
                     BondFund = Funds(0)
                     BondBalance = _dctBalances(CLng(row.Cells("EntityID").Value))
                     ' Exit Sub stops the whole sweep at this fund. Checks already written for
@@ -265,7 +265,7 @@ Public Class ucBondSweep
                     strPayCtryId = ""
                     BondCheckComment = BondCheckComment.Trim()
 
-                    BFEL.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.ActiveEntitiesByID, Bond.PrimaryEntityID)
+                    BFEL.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityID, Bond.PrimaryEntityID)
                     ' The bond's entity name goes on the memo only when checks are printed.
                     ' Otherwise the memo is just "Bond Remittance" plus the notes.
                     If BFEL.Count > 0 AndAlso chkPrintCheck.Checked Then
@@ -423,7 +423,7 @@ Public Class ucBondSweep
         Try
             If Not Me.DesignMode Then
                 'Permits/Rights Check - Allow Bond Payment Change
-                If Not libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.ChangeBondPayment) Then
+                If Not libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.ChangeCheckNumber) Then
                     ' Without the ChangeBondPayment right, the user cannot edit the first check
                     ' number and keeps the computed default.
                     Me.nmCheckNumber.Enabled = False

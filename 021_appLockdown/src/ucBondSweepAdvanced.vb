@@ -22,7 +22,7 @@ Public Class ucBondSweepAdvanced
             Me.nmCheckNumber.Value = libLockdown.Globals.GlobalSettings.UserOptions.CheckNumberLast(_CashDrawer.BankAccountID) + 1
         Catch ex As Exception
         End Try
-        If Not libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.ChangeBondPayment) Then
+        If Not libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.ChangeCheckNumber) Then
             Me.nmCheckNumber.Enabled = False
         End If
 
@@ -35,7 +35,7 @@ Public Class ucBondSweepAdvanced
     ''' </summary>
     Private Sub BindGrid()
         Dim FundList As New libLockdown.FinancialEntityList
-        FundList.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.ActiveGroup, libLockdown.FinancialEntity.EntityGroupEnum.Fund)
+        FundList.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.ActiveGroup, libLockdown.FinancialEntity.EntityGroupEnum.SiteFund)
         _Funds.Clear()
         For Each Fund As libLockdown.FinancialEntity In FundList
             If Fund.IsBondFund AndAlso (Fund.PrimaryBankAccountID = 0 OrElse Fund.PrimaryBankAccountID = _CashDrawer.BankAccountID) Then
@@ -46,11 +46,11 @@ Public Class ucBondSweepAdvanced
         _Bonds = New libLockdown.TransactionList
         _Details = New libLockdown.TransactionDetailList
         If libLockdown.Globals.GlobalSettings.UserOptions.BondClosedBeforePay Then
-            _Bonds.DBFind(True, libLockdown.TransactionList.DBFindEnum.BondsNotSwept, 0)
+            _Bonds.DBFind(True, libLockdown.TransactionList.DBFindEnum.BondsPaidUnswept, 0)
         Else
             _Bonds.DBFind(True, libLockdown.TransactionList.DBFindEnum.BondsActiveAll, 0)
         End If
-        _Details.DBFind(_Bonds, libLockdown.TransactionDetailList.DBFindListEnum.Bonds)
+        _Details.DBFind(_Bonds, libLockdown.TransactionDetailList.DBFindListEnum.ByTransactionID)
 
         _Table = New DataTable("Bonds")
         _Table.Columns.Add("Include", GetType(Boolean))
@@ -177,7 +177,7 @@ Public Class ucBondSweepAdvanced
             intTransID = Fund.CheckDisbursement(libLockdown.Globals.GlobalSettings.Database, Nothing, Fund.CheckPayTo, CheckNumber, Total, strComment, True, True, Date.Now, Date.Now, "", 0, 0, _CashDrawer.BankAccountID, False)
 
             For Each Bond As libLockdown.Transaction In Bonds
-                Dim TD As libLockdown.TransactionDetail = Me._Details.Find(libLockdown.TransactionDetailList.FindEnum.ByBondTransactionID, Bond.TransactionID)
+                Dim TD As libLockdown.TransactionDetail = Me._Details.Find(libLockdown.TransactionDetailList.FindEnum.ByTransactionID, Bond.TransactionID)
                 TD.DisburseTransactionID = intTransID
                 TD.DBUpdate(Nothing)
             Next

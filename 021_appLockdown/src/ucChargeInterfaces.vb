@@ -25,13 +25,13 @@ Public Class ucChargeInterfaces
     If e.NewValue = CheckState.Checked Then
       With CType(clbChargeInterfaces.Items(e.Index), ClbItem)
         Select Case CType(.DataValue, TFFileIOBase.ChargeInterfaces)
-          Case TFFileIOBase.ChargeInterfaces.OdysseySelvinixPhoneSystem
+          Case TFFileIOBase.ChargeInterfaces.Selvinix
             pnlSelvinixOptions.Visible = True
             pnlSelvinixOptions.BringToFront()
-          Case TFFileIOBase.ChargeInterfaces.StMarysParishLANDAVEL
+          Case TFFileIOBase.ChargeInterfaces.StMarys
             pnlStMarysParish.Visible = True
             pnlStMarysParish.BringToFront()
-          Case TFFileIOBase.ChargeInterfaces.BondLANDAVEL
+          Case TFFileIOBase.ChargeInterfaces.Norrofen
             pnlNorrofenBondChargeInterace.Visible = True
             pnlNorrofenBondChargeInterace.BringToFront()
         End Select

@@ -242,7 +242,7 @@ Partial Public Class ucCheckRegister
     End Function
 
     Private Sub SecurityDisplay()
-        cmdReconcile.Visible = Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.VOID_IN_CHECK_REGISTER)
+        cmdReconcile.Visible = Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CheckReconcile)
         cmdRenumber.Visible = Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ChangeCheckNumber)
         cmdVoid.Visible = Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ChangeCheckNumber)
         ' The ACH view is removed only when none of these ACH-related options are turned on. Once
@@ -309,7 +309,7 @@ Partial Public Class ucCheckRegister
         Dim Accounts As BankAccountList = New BankAccountList
         Dim Account As BankAccount
         Dim Counter As Long
-        Accounts.DBFind(BankAccountList.DBFindEnum.DropDownVisible, "0")
+        Accounts.DBFind(BankAccountList.DBFindEnum.All, "0")
         cmbBankAccount.Items.Clear()
         ' The account picker appears only when there is more than one account to choose from.
         If Accounts.Count > 1 Then
@@ -396,7 +396,7 @@ Partial Public Class ucCheckRegister
         If cmbBankAccount.Items.Count > 1 Then
             Dim BankAccountID As Integer = Globals.GlobalSettings.CashDrawer.BankAccountID
             If cmbBankAccount.SelectedIndex >= 0 Then BankAccountID = cmbBankAccount.SelectedItem.DataValue
-            Checks.DBFind(True, TransactionList.DBFindEnum.RegisterChecks, BankAccountID)
+            Checks.DBFind(True, TransactionList.DBFindEnum.AllChecksByBankAccountID, BankAccountID)
             Checks.DBFind(False, TransactionList.DBFindEnum.RegisterChecks_RecUC, BankAccountID)
         Else
             Checks.DBFind(True, TransactionList.DBFindEnum.AllTransactions, "0")

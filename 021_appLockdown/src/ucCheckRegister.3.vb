@@ -116,7 +116,7 @@ Partial Public Class ucCheckRegister
                 mnuAllDeposits.Checked = True
                 cmdView.Visible = True
                 cmdPrint.Visible = True
-                cmdSplitDeposit.Visible = Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.Banking)
+                cmdSplitDeposit.Visible = Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.Deposit)
                 gridDeposits.BringToFront()
             Case DisplayRegTypeEnum.Reconciles
                 mnuReconciles.Checked = True
@@ -350,7 +350,7 @@ Partial Public Class ucCheckRegister
         cmdUnvoid.Visible = False
         cmdRenumber.Visible = False
 
-        If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.Accounting) = False Then Return
+        If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ChangeCheckNumber) = False Then Return
 
         If _DisplayType = DisplayRegTypeEnum.Checks Then
             If gridChecks2.Selected.Rows.Count > 0 Then

@@ -94,7 +94,7 @@ Partial Public Class ucCheckRegister
                 ' and any other type is refused.
                 If viewCheck(0).Type = Transaction.TransactionType.ttRetailCheck Then
                     PrintReceipt(Destination, viewCheck(0).TransactionID, False, True)
-                ElseIf viewCheck(0).Type = Transaction.TransactionType.ttCheckWritingCheck Then
+                ElseIf viewCheck(0).Type = Transaction.TransactionType.Check Then
                     ' Only printing asks for confirmation. Viewing opens the check directly.
                     If Destination = ViewPrintEnum.Print Then
                         Dim strPrompt As String = String.Empty
@@ -177,7 +177,7 @@ Partial Public Class ucCheckRegister
                             Case Transaction.ACHReceiptTypes.achrGiftCard
                                 Call RunGiftCardACHReport(Destination, CInt(Me.gridDeposits.Selected.Rows(0).Cells("TransactionID").Value))
                                 PrintReceipt(Destination, CLng(Me.gridDeposits.Selected.Rows(0).Cells("TransactionID").Value), False, True)
-                            Case Transaction.ACHReceiptTypes.achrClientPayment
+                            Case Transaction.ACHReceiptTypes.Settlement
                                 Call RunSettlementAchReport(Destination, CInt(Me.gridDeposits.Selected.Rows(0).Cells("TransactionID").Value))
                             Case Transaction.ACHReceiptTypes.achrDirectDeposit
                                 Call RunDirectDepositACHReport(Destination, CInt(Me.gridDeposits.Selected.Rows(0).Cells("TransactionID").Value))

@@ -97,7 +97,7 @@ Public Class ucContactList
 
             ' Load contact list
             Dim cctList As New ContactList
-            cctList.DBFind(libLockdown.ContactList.DBFindEnum.ByLinkedEntity, EntityID)
+            cctList.DBFind(libLockdown.ContactList.DBFindEnum.ByEntityID, EntityID)
             cctList.ActivateFilter("", "Type ASC, LastName ASC, FirstName ASC, ContactID ASC")
 
             ' Fill contact list with unbound contacts
@@ -193,7 +193,7 @@ Public Class ucContactList
             Contact.Type = libLockdown.Contact.ContactType.Primary
         Else
             ' Otherwise indicate that this is some other contact.
-            Contact.Type = libLockdown.Contact.ContactType.Other
+            Contact.Type = libLockdown.Contact.ContactType.Alternate
         End If
 
         ' Have the id window result added to the contact.
@@ -320,7 +320,7 @@ Public Class ucContactList
 
                     ' The contact must be of the proper type for a resident
                     If objNewCont.Type = Contact.ContactType.Primary Then
-                        objNewCont.Type = Contact.ContactType.Other
+                        objNewCont.Type = Contact.ContactType.Alternate
                     ElseIf objNewCont.Type = Contact.ContactType.ResidentEmployer Then
                         MessageBox.Show("An employer cannot be the primary contact for a resident.", "Lockdown")
                     ElseIf objNewCont.Type = Contact.ContactType.AuthorizedContact Then
@@ -336,7 +336,7 @@ Public Class ucContactList
                         ' is written at once only when the record is already saved.
                         For Each objCont In Contacts
                             If objCont.ContactID <> objNewCont.ContactID AndAlso objCont.Type = Contact.ContactType.Primary Then
-                                objCont.Type = Contact.ContactType.Other
+                                objCont.Type = Contact.ContactType.Alternate
                                 If Not Me.IsNewEntity Then
                                     objCont.DBUpdate()
                                 End If
@@ -346,7 +346,7 @@ Public Class ucContactList
                     End If
                 Else
                     If objNewCont.Type = Contact.ContactType.Primary Then
-                        objNewCont.Type = Contact.ContactType.Other
+                        objNewCont.Type = Contact.ContactType.Alternate
                     Else
 
                         ' Set the contact as the main contact
@@ -355,7 +355,7 @@ Public Class ucContactList
                         ' Clear out all other main contacts
                         For Each objCont In Contacts
                             If objCont.ContactID <> objNewCont.ContactID AndAlso objCont.Type = Contact.ContactType.Primary Then
-                                objCont.Type = Contact.ContactType.Other
+                                objCont.Type = Contact.ContactType.Alternate
                                 If Not Me.IsNewEntity Then
                                     objCont.DBUpdate()
                                 End If

@@ -95,12 +95,12 @@ Public Class ucDebtWriteoff
                 lblUserLabel.Visible = True
                 lblUserName.Visible = True
                 users = New UserList
-                users.DBFind(UserList.DBFindEnum.SingleUser, gridTransactions.Selected.Rows(0).Cells("UserID").Value)
+                users.DBFind(UserList.DBFindEnum.ByUserID, gridTransactions.Selected.Rows(0).Cells("UserID").Value)
                 lblUserName.Text = users(0).DisplayName
 
                 ' Payments show a check number, and adjustments show who paid and who was paid.
                 ' Other types show neither.
-                If gridTransactions.Selected.Rows(0).Cells("Type").Value = Transaction.TransactionType.PaymentTransaction Then
+                If gridTransactions.Selected.Rows(0).Cells("Type").Value = Transaction.TransactionType.BillPayment Then
                     lblCheckLabel.Visible = True
                     lblCheckNumber.Visible = True
                     lblCheckNumber.Text = CStr(gridTransactions.Selected.Rows(0).Cells("DisplayCheckNumber").Value)

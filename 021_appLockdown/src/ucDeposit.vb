@@ -226,7 +226,7 @@ Public Class ucDeposit
                     Return "(CashDrawerID = " & libLockdown.Globals.GlobalSettings.CashDrawer.CashDrawerID & " OR CashDrawerID = " & _
                     libLockdown.Globals.GlobalSettings.UserOptions.SavingsCashDrawerID & ")"
                 ElseIf (libLockdown.Globals.GlobalSettings.UserOptions.BondAgencyCashDrawerID > 0) AndAlso _
-                       libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.AllowBondCashDrawerView) Then
+                       libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.BondPayments) Then
                     Return "(CashDrawerID = " & libLockdown.Globals.GlobalSettings.CashDrawer.CashDrawerID & " OR CashDrawerID = " & _
                     libLockdown.Globals.GlobalSettings.UserOptions.BondAgencyCashDrawerID & ")"
                 Else
@@ -266,8 +266,8 @@ Public Class ucDeposit
 
         ' If feature is enabled to display Stashes then check to see if the user has the security
         ' to view the stashes screen. If not hide the stash button
-        If libLockdown.Globals.GlobalSettings.UserOptions.EnableCashDrawerStashing AndAlso (libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.AllowViewStashes) OrElse _
-                libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.AllowBuyStashes)) Then
+        If libLockdown.Globals.GlobalSettings.UserOptions.EnableCashDrawerStashing AndAlso (libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.StashTransactions) OrElse _
+                libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.UnstashTransactions)) Then
             Dim list As New libLockdown.TransactionGroupList
             list.DBFind(libLockdown.TransactionGroupList.DBFindEnum.ByType, libLockdown.TransactionGroup.Types.Stash)
             ' The notice shows only when at least one stash group exists.
@@ -359,9 +359,9 @@ Public Class ucDeposit
                 bankAccountID = CInt(cmbBankAccount.SelectedItem.DataValue)
             End If
 
-            Transactions.DBFind(libLockdown.TransactionList.DBFindEnum.MoneyCounts_byUserandBankAcct, bankAccountID, 0, rangeStart)
+            Transactions.DBFind(libLockdown.TransactionList.DBFindEnum.MoneyCountsByBankAccountID, bankAccountID, 0, rangeStart)
         Else
-            Transactions.DBFind(libLockdown.TransactionList.DBFindEnum.MoneyCounts_byUser, 0, 0, rangeStart)
+            Transactions.DBFind(libLockdown.TransactionList.DBFindEnum.MoneyCounts, 0, 0, rangeStart)
         End If
     End Sub
 
@@ -607,7 +607,7 @@ Public Class ucDeposit
 
         If list.Count > 0 Then
             'Save the deposit
-            depositID = list.BankDeposit(txtComment.Text, System.DateTime.Now, System.DateTime.Now)
+            depositID = list.BankDeposit(txtComment.Text, System.DateTime.Now, System.DateTime.Now, "")
 
             list.Clear()
 
@@ -632,7 +632,7 @@ Public Class ucDeposit
         Dim item As Infragistics.Win.ValueListItem
         Dim counter As Long
 
-        bankAccounts.DBFind(libLockdown.BankAccountList.DBFindEnum.Find_By_Active, "0")
+        bankAccounts.DBFind(libLockdown.BankAccountList.DBFindEnum.All, "0")
 
         cmbBankAccount.Items.Clear()
 

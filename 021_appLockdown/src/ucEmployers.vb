@@ -17,9 +17,9 @@ Public Class ucEmployers
         ' Show Inactive lists every non-deleted employer; otherwise only active ones are listed.
         ' Only Start clears the flag.
         If _ShowInactive Then
-            _Employers.DBFind(True, FinancialEntityList.DBFindEnum.ftEntireTableMinusDeleted, FinancialEntity.EntityGroupEnum.Employer)
+            _Employers.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Employer)
         Else
-            _Employers.DBFind(True, FinancialEntityList.DBFindEnum.ftActiveEntireTable, FinancialEntity.EntityGroupEnum.Employer)
+            _Employers.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Employer)
         End If
         _Employers.ActivateFilter("", "Name ASC", DataViewRowState.CurrentRows)
 

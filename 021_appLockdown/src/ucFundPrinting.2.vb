@@ -53,7 +53,7 @@ Partial Public Class ucFundPrinting
         InitializeComponent()
 
         ' Only the caption changes; the checkbox keeps its name and role.
-        If libLockdown.Globals.GlobalSettings.UserOptions.DebtExportFormat = libLockdown.TRIPExportFormatsEnum.SDCDebtSummary Then
+        If libLockdown.Globals.GlobalSettings.UserOptions.DebtExportFormat = libLockdown.modMisc.DebtExportFormat.SDC Then
             chkTRIPDebtSummary.Text = "SDC Debt Summary"
         End If
         ' Add any initialization after the InitializeComponent() call.
@@ -63,7 +63,7 @@ Partial Public Class ucFundPrinting
         cmbTags.Items.Clear()
         Dim TagList As New libLockdown.TagList
 
-        TagList.DBFind(libLockdown.TagList.DBFindEnum.dbfAll, 0)
+        TagList.DBFind(libLockdown.TagList.DBFindEnum.All, 0)
 
         Dim item As New Infragistics.Win.ValueListItem
         item.DisplayText = "Select a Tag"
@@ -375,7 +375,7 @@ Partial Public Class ucFundPrinting
         TList.DBFind(True, libLockdown.TransactionList.DBFindEnum.dbfCollectionsInPeriod, _Fund.EntityID, 0, _StartDate, _EndDate, -1, -1, _BankAccounts, cmbTags.SelectedItem.DataValue)
         ' Residents are fetched only by the IDs found in the collections list. Anyone with no
         ' collection in the period is left out, and an empty period gives an empty resident list.
-        EntList.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.dbfByIDList, TList.BuildInvolvedEntityIDList)
+        EntList.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityIDList, TList.BuildInvolvedEntityIDList)
 
         Dim rpt As New rptCollectionsSummary
         rpt.Residents = EntList
@@ -396,7 +396,7 @@ Partial Public Class ucFundPrinting
         Dim TList As New libLockdown.TransactionList
         Dim EntList As New libLockdown.FinancialEntityList
         TList.DBFind(True, libLockdown.TransactionList.DBFindEnum.dbfCollectionsInPeriod, _Fund.EntityID, 0, _StartDate, _EndDate, -1, -1, _BankAccounts, cmbTags.SelectedItem.DataValue)
-        EntList.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.dbfByIDList, TList.BuildInvolvedEntityIDList)
+        EntList.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityIDList, TList.BuildInvolvedEntityIDList)
 
         Dim rpt As New rptCollectionsSummaryBills
         rpt.Residents = EntList

@@ -20,7 +20,7 @@ Partial Public Class ucFundPrinting
         ' With no bank account chosen yet, reports default to the cash drawer's bank account.
         If _BankAccounts Is Nothing Then
             _BankAccounts = New BankAccountList
-            _BankAccounts.DBFind(BankAccountList.DBFindEnum.BankAccountID, Globals.GlobalSettings.CashDrawer.BankAccountID)
+            _BankAccounts.DBFind(BankAccountList.DBFindEnum.ByID, Globals.GlobalSettings.CashDrawer.BankAccountID)
         End If
 
         ' Start falls back to 1/1/1990 when the date and time text does not parse. When the time
@@ -267,7 +267,7 @@ Partial Public Class ucFundPrinting
             ' Forfeitures run against the forfeiture entity from user options, not _Fund, which is
             ' why no fund check is made. Results are also filtered by the tag chosen in cmbTags.
             Dim forfeitureEntity As FinancialEntity = Globals.GlobalSettings.SiteFunds.Find(Globals.GlobalSettings.UserOptions.ForfeitureEntityID(""))
-            trans.DBFind(True, TransactionList.DBFindEnum.TransactionsByEntityAndDateWithFrom, forfeitureEntity.EntityID, 0, _StartDate, _EndDate, -1, -1, _BankAccounts, cmbTags.SelectedItem.DataValue)
+            trans.DBFind(True, TransactionList.DBFindEnum.ByEntityID_ALL, forfeitureEntity.EntityID, 0, _StartDate, _EndDate, -1, -1, _BankAccounts, cmbTags.SelectedItem.DataValue)
             trans.ActivateFilter("", "DatePosted DESC", DataViewRowState.CurrentRows)
             Dim rpt As New rptAccountForfeitures
             rpt.Transactions = trans
@@ -294,16 +294,16 @@ Partial Public Class ucFundPrinting
                         ' find the facility this forfeiture was applied to
                         If tran.PrimaryEntityID = forfeitureEntity.EntityID Then
                             ' tran is a xfer transaction
-                            faciliites.DBFind(True, FinancialEntityList.DBFindEnum.FinancialEntityFind, tran.SecEntityID)
+                            faciliites.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, tran.SecEntityID)
                         Else
                             ' tran is a collection... if we ever allow deletion of collections after transfers the
                             ' logic will need to be changed to handle the transaction to a fund representing re-deposit
-                            faciliites.DBFind(True, FinancialEntityList.DBFindEnum.FinancialEntityFind, tran.PrimaryEntityID)
+                            faciliites.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, tran.PrimaryEntityID)
                         End If
 
                         ' Uses the first generic contact of the facility. The line is still added
                         ' with Nothing when the facility has none.
-                        contacts.DBFind(ContactList.DBFindEnum.EntityID, faciliites(0).EntityID, Contact.ContactType.GenericContact)
+                        contacts.DBFind(ContactList.DBFindEnum.ByEntityIDAndType, faciliites(0).EntityID, Contact.ContactType.Primary)
                         If contacts.Count > 0 Then
                             report.AddReportLine(faciliites(0), _EndDate, contacts(0), tran)
                         Else
@@ -457,7 +457,7 @@ Partial Public Class ucFundPrinting
 
             If _BankAccounts Is Nothing OrElse _BankAccounts.Count < 1 Then
                 _BankAccounts = New BankAccountList
-                _BankAccounts.DBFind(BankAccountList.DBFindEnum.BankAccountID, Globals.GlobalSettings.CashDrawer.BankAccountID)
+                _BankAccounts.DBFind(BankAccountList.DBFindEnum.ByID, Globals.GlobalSettings.CashDrawer.BankAccountID)
             End If
         End If
     End Sub

@@ -70,8 +70,8 @@ Public Class ucFundSweep
         ' Must run before Funds.DBFind, which needs _SweepableFundIDs.
         LoadFundGroups()
 
-        Me.Funds.DBFind(True, FinancialEntityList.DBFindEnum.SrchGroupList, FinancialEntity.EntityGroupEnum.Agency, _SweepableFundIDs, True)
-        Me.Accounts.DBFind(True, AccountList.DBFindEnum.SrchGroupList, AccountList.AccountType.BankAccounts)
+        Me.Funds.DBFind(True, FinancialEntityList.DBFindEnum.FundsToSweep, FinancialEntity.EntityGroupEnum.SiteFund, _SweepableFundIDs, True)
+        Me.Accounts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.ASSET_BANK_ACCOUNT)
         ' Must be loaded before the first bind; ParseFundAccount and InitializeRow exclude these
         ' funds.
         LoadCashDrawerFundIDs()
@@ -130,7 +130,7 @@ Public Class ucFundSweep
         Me._TransactionsForFund.Clear()
 
         If Me.chkCollections.Checked = False Then
-            Accounts.DBFind(True, AccountList.DBFindEnum.SrchGroupList, AccountList.AccountType.BankAccounts)
+            Accounts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.ASSET_BANK_ACCOUNT)
             If Me.cmbBankAccount.SelectedItem IsNot Nothing Then
                 Me.Accounts.ActivateFilter("BankAccountID = " & CType(Me.cmbBankAccount.SelectedItem.DataValue, BankAccount).BankAccountID, "", DataViewRowState.CurrentRows)
             Else
@@ -226,7 +226,7 @@ Public Class ucFundSweep
                     Me._AccountChanges.EndDate = MaxDayDate(dtBalanceEnd.Value)
                     EndDate = Me._AccountChanges.EndDate
 
-                    trnChanges.DBFind(True, TransactionList.DBFindEnum.SrchFinancialEntityIDAndAccountID, Fund.EntityID, 0, Me._AccountChanges.SinceDate, Me._AccountChanges.EndDate)
+                    trnChanges.DBFind(True, TransactionList.DBFindEnum.ByEntityID_ALL, Fund.EntityID, 0, Me._AccountChanges.SinceDate, Me._AccountChanges.EndDate)
 
                     Me._AccountChanges.LoadChangesByAccountID(Globals.GlobalSettings.Database, True, Account.AccountID, Account.Type)
                     changedBalance = Me._AccountChanges.GetBalanceChangeByID(Account.AccountID, Account.IsDebitBalance)
@@ -477,7 +477,7 @@ Public Class ucFundSweep
                             End If
 
                             trnFund = New TransactionList
-                            trnFund.DBFind(True, TransactionList.DBFindEnum.SrchGUIDList, _TransactionsForFund(fefund.EntityID))
+                            trnFund.DBFind(True, TransactionList.DBFindEnum.TransactionsByGUIDList, _TransactionsForFund(fefund.EntityID))
                             dctFunds.Add(fefund.EntityID, trnFund)
                         Next
 
@@ -554,7 +554,7 @@ Public Class ucFundSweep
     ''' </summary>
     Private Sub LoadBankAccounts()
         Dim bankaccounts As New BankAccountList
-        bankaccounts.DBFind(BankAccountList.DBFindEnum.SrchCashDrawerAccounts, "0", False)
+        bankaccounts.DBFind(BankAccountList.DBFindEnum.All, "0", False)
         Dim ValueListItem As Infragistics.Win.ValueListItem
         Dim BankAccount As BankAccount
         Dim Index As Long = 0
@@ -583,7 +583,7 @@ Public Class ucFundSweep
 
     Private Sub LoadFundGroups()
         Dim FundGroups As New FundGroupsList
-        FundGroups.DBFind(FundGroupsList.DBFindEnum.SrchListOfSweepFundGroups, "")
+        FundGroups.DBFind(FundGroupsList.DBFindEnum.AllActive_Sweepable_OrderedByName, "")
         _SweepableFundIDs = FundGroupsList.GetSweepableFundGroupsString
 
         ddlFundGroup.Items.Clear()
@@ -628,7 +628,7 @@ Public Class ucFundSweep
         If chkCollections.Checked Then
             _Transactions.Clear()
             For Each fund In Funds
-                _Transactions.DBFind(False, TransactionList.DBFindEnum.SrchFinancialEntityIDAndAccountIDChangeDate, fund.EntityID, 0, CDate(dtBalanceDate.Text.ToString), MaxDayDate(CDate(dtBalanceEnd.Text.ToString)))
+                _Transactions.DBFind(False, TransactionList.DBFindEnum.ByEntityID_ALL, fund.EntityID, 0, CDate(dtBalanceDate.Text.ToString), MaxDayDate(CDate(dtBalanceEnd.Text.ToString)))
                 StartDate = CDate(dtBalanceDate.Text.ToString)
                 EndDate = MaxDayDate(CDate(dtBalanceEnd.Text.ToString))
             Next
@@ -656,7 +656,7 @@ Public Class ucFundSweep
             UltraLabel4.Visible = chkCollections.Checked
             _Transactions.Clear()
             For Each fund In Funds
-                _Transactions.DBFind(False, TransactionList.DBFindEnum.SrchFinancialEntityIDAndAccountIDChangeDate, fund.EntityID, 0, CDate(dtBalanceDate.Text.ToString), MaxDayDate(CDate(dtBalanceEnd.Text.ToString)))
+                _Transactions.DBFind(False, TransactionList.DBFindEnum.ByEntityID_ALL, fund.EntityID, 0, CDate(dtBalanceDate.Text.ToString), MaxDayDate(CDate(dtBalanceEnd.Text.ToString)))
                 StartDate = CDate(dtBalanceDate.Text.ToString)
                 EndDate = MaxDayDate(CDate(dtBalanceEnd.Text.ToString))
             Next
@@ -667,9 +667,9 @@ Public Class ucFundSweep
     Private Sub ddlFundGroup_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ddlFundGroup.SelectionChanged
         ' Zero loads all agency funds in sweepable groups; otherwise the chosen group's funds.
         If Me.ddlFundGroup.SelectedItem.DataValue = 0 Then
-            Funds.DBFind(True, FinancialEntityList.DBFindEnum.SrchGroupList, FinancialEntity.EntityGroupEnum.Agency, _SweepableFundIDs, True)
+            Funds.DBFind(True, FinancialEntityList.DBFindEnum.FundsToSweep, FinancialEntity.EntityGroupEnum.SiteFund, _SweepableFundIDs, True)
         Else
-            Funds.DBFind(True, FinancialEntityList.DBFindEnum.SrchFundGroupList, Me.ddlFundGroup.SelectedItem.DataValue, Nothing, True)
+            Funds.DBFind(True, FinancialEntityList.DBFindEnum.FundsToSweep_InFundGroup, Me.ddlFundGroup.SelectedItem.DataValue, Nothing, True)
         End If
 
         BindGrids()

@@ -577,7 +577,7 @@ Partial Class ucGroupPay
         FinancialEntity3.DOCNumber = ""
         FinancialEntity3.DriversLicense = ""
         FinancialEntity3.EMType = ""
-        FinancialEntity3.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Unknown
+        FinancialEntity3.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Unspecified
         FinancialEntity3.EthnicCode = libLockdown.FinancialEntity.EthnicGroupEnum.Unspecified
         FinancialEntity3.EthnicCodeInt = 0
         FinancialEntity3.FederalID = ""
@@ -618,7 +618,7 @@ Partial Class ucGroupPay
         FinancialEntity3.Race = ""
         FinancialEntity3.ReleaseDisposition = ""
         FinancialEntity3.ResidentIDString = "0"
-        FinancialEntity3.ResidentSubGroup = libLockdown.FinancialEntity.ResidentSubGroups.Unknown
+        FinancialEntity3.ResidentSubGroup = libLockdown.FinancialEntity.ResidentSubGroups.None
         FinancialEntity3.SalesTaxInPrice = False
         FinancialEntity3.SalesTaxPercent = 0R
         FinancialEntity3.SalesTaxRate = 0
@@ -666,7 +666,7 @@ Partial Class ucGroupPay
         FinancialEntity4.DOCNumber = ""
         FinancialEntity4.DriversLicense = ""
         FinancialEntity4.EMType = ""
-        FinancialEntity4.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Unknown
+        FinancialEntity4.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Unspecified
         FinancialEntity4.EthnicCode = libLockdown.FinancialEntity.EthnicGroupEnum.Unspecified
         FinancialEntity4.EthnicCodeInt = 0
         FinancialEntity4.FederalID = ""
@@ -707,7 +707,7 @@ Partial Class ucGroupPay
         FinancialEntity4.Race = ""
         FinancialEntity4.ReleaseDisposition = ""
         FinancialEntity4.ResidentIDString = "0"
-        FinancialEntity4.ResidentSubGroup = libLockdown.FinancialEntity.ResidentSubGroups.Unknown
+        FinancialEntity4.ResidentSubGroup = libLockdown.FinancialEntity.ResidentSubGroups.None
         FinancialEntity4.SalesTaxInPrice = False
         FinancialEntity4.SalesTaxPercent = 0R
         FinancialEntity4.SalesTaxRate = 0

@@ -199,10 +199,10 @@ Public Class ucGroupPay
 
             ' A restriction may be both manual and auto assign, in which case both searches run.
             If res1.IsManualAssign Then
-                Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.FindByGroupWithRestriction, FinancialEntity.EntityGroupEnum.Resident, 0, 0, res, SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident, 0, 0, res, SearchParameterGroup.LogicalOperationEnum.OrOperation)
             End If
             If res1.IsAutoAssign Then
-                Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.FindByGroupWithRestriction, FinancialEntity.EntityGroupEnum.Resident, 0, 0, res, False, SearchParameterGroup.LogicalOperationEnum.AndOperation, True, True)
+                Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident, 0, 0, res, False, SearchParameterGroup.LogicalOperationEnum.AndOperation, True, True)
             End If
 
             BindResidentGrid()

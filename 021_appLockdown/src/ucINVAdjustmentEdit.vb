@@ -35,7 +35,7 @@ Public Class ucINVAdjustmentEdit
 
         DisplayAdjustmentReasonCodes()
         DisplayReasons()
-        _KitProducts.DBFind(KitProductsList.DBFindEnum.All)
+        _KitProducts.DBFind(KitProductsList.DBFindEnum.All, Nothing)
         txtSearch.Focus()
     End Sub
 
@@ -54,7 +54,7 @@ Public Class ucINVAdjustmentEdit
 
         Reason = New ValueListItem
         Reason.DisplayText = "Inventory Count"
-        Reason.DataValue = Transaction.InventoryAdjustType.iatToCount
+        Reason.DataValue = Transaction.InventoryAdjustType.InventoryCount
         cmbReason.Items.Add(Reason)
         If Reason.DataValue = GlobalSettings.UserOptions.InvAdjustDefaultType Then
             cmbReason.SelectedIndex = 1
@@ -360,7 +360,7 @@ Public Class ucINVAdjustmentEdit
         If cmbReason.SelectedIndex >= 0 Then
             Reason = CType(cmbReason.SelectedItem.DataValue, Transaction.InventoryAdjustType)
         Else
-            Reason = Transaction.InventoryAdjustType.iatToCount
+            Reason = Transaction.InventoryAdjustType.InventoryCount
         End If
 
         If cmbAdjustmentReasonCode.SelectedIndex <= 0 AndAlso cmbAdjustmentReasonCode.Visible Then
@@ -376,7 +376,7 @@ Public Class ucINVAdjustmentEdit
                 Prd = Products.Find(ProductList.FindEnum.ByProductID, Row.Cells("ProductID").Value)
                 AdjQty = CLng(Row.Cells("QtyAdjust").Value)
                 If Prd.IsKit Then
-                    Kit = _KitProducts.Find(KitProductsList.FindEnum.dbfByBulkID, Prd.ProductID)
+                    Kit = _KitProducts.Find(KitProductsList.FindEnum.ByKitProductID, Prd.ProductID)
                     If Kit IsNot Nothing Then
                         Bulk = Products.Find(ProductList.FindEnum.ByProductID, Kit.PartProductID)
                         If Bulk IsNot Nothing Then
@@ -612,7 +612,7 @@ NextIteration:
         If cmbReason.SelectedIndex >= 0 Then
             ReasonType = CType(cmbReason.SelectedItem.DataValue, Transaction.InventoryAdjustType)
 
-            If ReasonType = Transaction.InventoryAdjustType.iatToCount Then
+            If ReasonType = Transaction.InventoryAdjustType.InventoryCount Then
                 gridDetails.DisplayLayout.Bands(0).Columns("StockLocation").Hidden = False
                 gridDetails.DisplayLayout.Bands(0).Columns("Total Cost").Hidden = True
                 gridDetails.DisplayLayout.Bands(0).Columns("PieceCost").Hidden = True

@@ -17,10 +17,10 @@ Public Class ucINVAdjustments
         ' Replaces the list the designer bound, so the grid has to be given the new instance again
         ' in BindAdjustmentGrid.
         Adjustments = New libLockdown.TransactionList
-        Adjustments.DBFind(True, TransactionList.DBFindEnum.InventoryAdjustments_byInventoryOnly, 0)
+        Adjustments.DBFind(True, TransactionList.DBFindEnum.InventoryAdjustmentsAll, 0)
 
         Dim _Locations As New FinancialEntityList
-        _Locations.DBFind(True, FinancialEntityList.DBFindEnum.Inventories_byType, FinancialEntity.EntityGroupEnum.Location, True)
+        _Locations.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory, True)
         ' Keeps only adjustments whose InventoryID belongs to a location inventory.
         Adjustments.ActivateFilter("InventoryID IN " & _Locations.BuildEntityIDListString, "", DataViewRowState.CurrentRows)
 

@@ -96,7 +96,7 @@ Public Class ucINVCustomerPeriodPrinting
         objItem.DataValue = 0
         cmbCustomers.Items.Add(objItem)
 
-        _Customers.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.CustomersList, libLockdown.FinancialEntity.EntityGroupEnum.GroupAllItems, True)
+        _Customers.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityGroup, libLockdown.FinancialEntity.EntityGroupEnum.Customer, True)
 
         _Customers.ActivateFilter("", "Name ASC", System.Data.DataViewRowState.CurrentRows)
         For Each objEntity In _Customers
@@ -404,25 +404,25 @@ Public Class ucINVCustomerPeriodPrinting
                         If Customers.Count < 1 Then
                             Select Case cmbCreditView.SelectedIndex
                                 Case 0 'show credits and non credits
-                                    objReceipts.DBFind(libLockdown.TransactionList.DBFindEnum.AR_AllInvoicesAndCredits_DateRange, 0, 0, StartDate, EndDate)
+                                    objReceipts.DBFind(libLockdown.TransactionList.DBFindEnum.CustInvoiceTransactionsActivePosted, 0, 0, StartDate, EndDate)
                                 Case 2 'show credits only
-                                    objReceipts.DBFind(libLockdown.TransactionList.DBFindEnum.AR_AllInvoicesSpecificTypesAndCredits_DateRange, 0, 0, StartDate, EndDate)
+                                    objReceipts.DBFind(libLockdown.TransactionList.DBFindEnum.CustInvoiceTransactionsCreditActivePosted, 0, 0, StartDate, EndDate)
                                 Case 1 'show no credits
-                                    objReceipts.DBFind(libLockdown.TransactionList.DBFindEnum.AR_AllInvoicesSpecificTypesNoCredits_DateRange, 0, 0, StartDate, EndDate)
+                                    objReceipts.DBFind(libLockdown.TransactionList.DBFindEnum.CustInvoiceTransactionsNoCreditActivePosted, 0, 0, StartDate, EndDate)
                             End Select
                         Else
                             Select Case cmbCreditView.SelectedIndex
                                 Case 0 'show credits and non credits
                                     For Each objEntity As libLockdown.FinancialEntity In Customers
-                                        objReceipts.DBFind(False, libLockdown.TransactionList.DBFindEnum.AR_InvoicesAndCredits_DateRange, objEntity.EntityID, 0, StartDate, EndDate)
+                                        objReceipts.DBFind(False, libLockdown.TransactionList.DBFindEnum.CustomerInvoicesByEntityIDActivePosted, objEntity.EntityID, 0, StartDate, EndDate)
                                     Next
                                 Case 2 'show credits only
                                     For Each objEntity As libLockdown.FinancialEntity In Customers
-                                        objReceipts.DBFind(False, libLockdown.TransactionList.DBFindEnum.AR_InvoicesSpecificTypesAndCredits_DateRange, objEntity.EntityID, 0, StartDate, EndDate)
+                                        objReceipts.DBFind(False, libLockdown.TransactionList.DBFindEnum.CustomerInvoicesCreditByEntityIDActivePosted, objEntity.EntityID, 0, StartDate, EndDate)
                                     Next
                                 Case 1 'show no credits
                                     For Each objEntity As libLockdown.FinancialEntity In Customers
-                                        objReceipts.DBFind(False, libLockdown.TransactionList.DBFindEnum.AR_InvoicesSpecificTypesNoCredits_DateRange, objEntity.EntityID, 0, StartDate, EndDate)
+                                        objReceipts.DBFind(False, libLockdown.TransactionList.DBFindEnum.CustomerInvoicesNoCreditByEntityIDActivePosted, objEntity.EntityID, 0, StartDate, EndDate)
                                     Next
                             End Select
 
@@ -430,16 +430,16 @@ Public Class ucINVCustomerPeriodPrinting
                     Else
                         Select Case cmbCreditView.SelectedIndex
                             Case 0 'show credits and non credits
-                                objReceipts.DBFind(libLockdown.TransactionList.DBFindEnum.AR_InvoicesAndCredits_DateRange, Customer.EntityID, 0, StartDate, EndDate)
+                                objReceipts.DBFind(libLockdown.TransactionList.DBFindEnum.CustomerInvoicesByEntityIDActivePosted, Customer.EntityID, 0, StartDate, EndDate)
                             Case 2 'show credits only
-                                objReceipts.DBFind(libLockdown.TransactionList.DBFindEnum.AR_InvoicesSpecificTypesAndCredits_DateRange, Customer.EntityID, 0, StartDate, EndDate)
+                                objReceipts.DBFind(libLockdown.TransactionList.DBFindEnum.CustomerInvoicesCreditByEntityIDActivePosted, Customer.EntityID, 0, StartDate, EndDate)
                             Case 1 'show no credits
-                                objReceipts.DBFind(libLockdown.TransactionList.DBFindEnum.AR_InvoicesSpecificTypesNoCredits_DateRange, Customer.EntityID, 0, StartDate, EndDate)
+                                objReceipts.DBFind(libLockdown.TransactionList.DBFindEnum.CustomerInvoicesNoCreditByEntityIDActivePosted, Customer.EntityID, 0, StartDate, EndDate)
                         End Select
                     End If
 
 
-                    objCustomers.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.TransactionID, libLockdown.FinancialEntity.EntityGroupEnum.GroupPublicNoScanCodeItems, True)
+                    objCustomers.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityGroup, libLockdown.FinancialEntity.EntityGroupEnum.Customer, True)
                     ' Keeps only receipts whose InventoryID is among the entities loaded into
                     ' objCustomers.
                     objReceipts.CopyInto(ResReceipts.BaseDataset, "InventoryID IN " & objCustomers.BuildEntityIDListString, System.Data.DataViewRowState.CurrentRows)
@@ -666,9 +666,9 @@ Public Class ucINVCustomerPeriodPrinting
         Dim sWorkorderCode As String
         Dim ReceiptList As New libLockdown.TransactionList
         If Customer Is Nothing Then
-            ReceiptList.DBFind(libLockdown.TransactionList.DBFindEnum.TransactionID_AR_InvoicesAndCredits_DateRange, 0, 0, startdate, Enddate)
+            ReceiptList.DBFind(libLockdown.TransactionList.DBFindEnum.CustInvoiceTransactionsActivePosted, 0, 0, startdate, Enddate)
         Else
-            ReceiptList.DBFind(libLockdown.TransactionList.DBFindEnum.InventoryID_AR_InvoicesAndCredits_DateRange, Customer.EntityID, 0, startdate, Enddate)
+            ReceiptList.DBFind(libLockdown.TransactionList.DBFindEnum.CustomerInvoicesByEntityIDActivePosted, Customer.EntityID, 0, startdate, Enddate)
         End If
         sWorkorderCode = InputBox("Enter the Resident's ID or last name to view.")
         If sWorkorderCode.Length > 0 Then
@@ -747,13 +747,13 @@ Public Class ucINVCustomerPeriodPrinting
 
 
         'retrieve all invoices between the two dates
-        InvoiceList = New appLockdown.libLockdown.InvoiceList
-        InvoiceList.DBFind(libLockdown.InvoiceList.DBFindEnum.ApprovedDatesInvoiceMonHead, 0, StartDate, EndDate)
+        InvoiceList = New libLockdown.InvoiceList
+        InvoiceList.DBFind(libLockdown.InvoiceList.DBFindEnum.All, 0, StartDate, EndDate)
 
         If libLockdown.Globals.GlobalSettings.UserOptions.PrinebexInterfaceEnabled("") Then
             Dim io As New libLockdown.PrinebexIO
             io.ExportLANDAVELFile(InvoiceList, Nothing)
-        ElseIf libLockdown.Globals.GlobalSettings.UserOptions.ZaldaTixInterfaceEnabled("") Then
+        ElseIf libLockdown.Globals.GlobalSettings.UserOptions.GoldenEagleInterfaceEnabled("") Then
             ' Runs the second interface's export. The label itself is made visible only when the
             ' first interface is enabled.
             Dim io As New libLockdown.EagleIO

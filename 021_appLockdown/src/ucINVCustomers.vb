@@ -34,7 +34,7 @@ Public Class ucINVCustomers
 
 
         ' Root users pass False as the last argument and so skip the filter every other user gets.
-        If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.Root) Then bFilter = False
+        If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.IsAdmin) Then bFilter = False
 
         If _ShowInactive Then
             Me.Customers.DBFind(True, FinancialEntityList.DBFindEnum.All, FinancialEntity.EntityGroupEnum.Customer, bFilter)

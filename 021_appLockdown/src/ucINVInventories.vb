@@ -16,15 +16,15 @@ Public Class ucINVInventories
 
     Public Function LoadInventories()
         'Load all Inventories
-        Dim ViewDeletes As Boolean = Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ViewDeletedRecord)
+        Dim ViewDeletes As Boolean = Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.IsAdmin)
 
         ' ViewDeletes is True only when the user lacks the ViewDeletedRecord right, and that value
         ' goes straight to DBFind.
         If _ShowInactive Then
-            Inventories.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroupAndAllArchived,
+            Inventories.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup,
                        FinancialEntity.EntityGroupEnum.Inventory, ViewDeletes)
         Else
-            Inventories.DBFind(True, FinancialEntityList.DBFindEnum.DisplayName,
+            Inventories.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup,
                        FinancialEntity.EntityGroupEnum.Inventory, ViewDeletes)
         End If
 

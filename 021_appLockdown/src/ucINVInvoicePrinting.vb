@@ -34,18 +34,18 @@ Public Class ucINVInvoicePrinting
         ' A preset InvoiceID loads only that transaction and narrows both dates to its post date.
         ' If it is not found, the default window stays but the list stays empty.
         If _InvoiceID > 0 Then
-            _Invoices.DBFind(True, TransactionList.DBFindEnum.byTransID, _InvoiceID)
+            _Invoices.DBFind(True, TransactionList.DBFindEnum.TransactionByID, _InvoiceID)
             If _Invoices.Count > 0 Then
                 _StartDate = _Invoices.Item(0).DatePosted
                 _EndDate = _Invoices.Item(0).DatePosted
             End If
         Else
-            _Invoices.DBFind(TransactionList.DBFindEnum.AllPostedCustomerInvoicesByDate, 0, 0, _StartDate, _EndDate)
+            _Invoices.DBFind(TransactionList.DBFindEnum.CustomerInvoicesAllPosted, 0, 0, _StartDate, _EndDate)
         End If
 
         Me.cmbResQtyDetailType.SelectedIndex = 0
         ' This list must be loaded before DisplayInvoices builds its InventoryID filter from it.
-        _Inventories.DBFind(True, FinancialEntityList.DBFindEnum.byActiveGroupEnum, FinancialEntity.EntityGroupEnum.Office)
+        _Inventories.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Inventory)
 
         DisplayInvoices()
     End Sub
@@ -78,7 +78,7 @@ Public Class ucINVInvoicePrinting
         Me.cmbInvoices.Items.Clear()
 
         'pre-load some data for the next 3 steps
-        _Customers.DBFind(True, FinancialEntityList.DBFindEnum.byActiveGroupEnum, FinancialEntity.EntityGroupEnum.Customer)
+        _Customers.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Customer)
         ' Details are needed because the loop below reads Detail.IsCollect and Detail.IsVending.
         _Invoices.LoadDetailList()
 
@@ -153,7 +153,7 @@ Public Class ucINVInvoicePrinting
         If Me.chkInvoice.Checked Then
             Dim allowPrint As Boolean = True
             Dim oDetails As New TransactionDetailList
-            oDetails.DBFind(True, TransactionDetailList.DBFindEnum.ByTransID, oINV.TransactionID)
+            oDetails.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, oINV.TransactionID)
             ' The reprint question is asked only when printing with WarnInvoiceReprint on and the
             ' first detail row is already marked Printed. Viewing never asks and never marks.
             If Globals.GlobalSettings.UserOptions.WarnInvoiceReprint AndAlso Destination = modPrinting.ViewPrintEnum.Print Then
@@ -471,7 +471,7 @@ Public Class ucINVInvoicePrinting
             _StartDate = CDate("1/1/1900")
             _EndDate = Date.Now
             ' The reload takes no dates. DisplayInvoices applies the new range.
-            _Invoices.DBFind(True, TransactionList.DBFindEnum.AllPostedCustomerInvoicesByDate, 0)
+            _Invoices.DBFind(True, TransactionList.DBFindEnum.CustomerInvoicesAllPosted, 0)
             DisplayInvoices()
             Cursor.Current = Cursors.Default
         End If
@@ -553,7 +553,7 @@ Public Class ucINVInvoicePrinting
     ''' </summary>
     Private Function VerifyCollectInvoicesImported(ByVal oInvoice As Transaction) As Boolean
         Dim oDetails As New TransactionDetailList
-        oDetails.DBFind(True, TransactionDetailList.DBFindEnum.ByTransID, oInvoice.TransactionID)
+        oDetails.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, oInvoice.TransactionID)
         Dim answer As Boolean = True
         If oDetails.Count > 0 Then
             If oDetails(0).PostingID > 0 AndAlso oDetails(0).IsIndigent = False Then
@@ -561,7 +561,7 @@ Public Class ucINVInvoicePrinting
                 oPostingList.DBFind(True, PostingList.DBFindEnum.byID, oDetails(0).PostingID)
                 If oPostingList(0).Type = Posting.Types.Collect Then
                     Dim oTransactions As New TransactionList
-                    oTransactions.DBFind(True, TransactionList.DBFindEnum.byPosting, oDetails(0).PostingID)
+                    oTransactions.DBFind(True, TransactionList.DBFindEnum.CustomerInvoicesByPostingID, oDetails(0).PostingID)
                     oTransactions.LoadDetailList()
                     Dim boolCollectFound As Boolean
                     Dim boolNonCollectFound As Boolean

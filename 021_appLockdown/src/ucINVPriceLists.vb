@@ -53,7 +53,7 @@ Public Class ucINVPriceLists
 
         ' Only users with PricelistFullAccess pass True for GetAll. Everyone else passes False,
         ' and DBFind decides what they get.
-        If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.PricelistFullAccess) Then GetAll = True
+        If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CustomerPrices) Then GetAll = True
 
         PriceLists.DBFind(PriceListList.DBFindEnum.All, 0, GetAll)
         ' An empty filter with CurrentRows shows every row except deleted ones, sorted by name A
@@ -285,7 +285,7 @@ Public Class ucINVPriceLists
                     ' Customers who use this list as a vendor pricelist get only their vendor
                     ' products exported. They are not added to feids, so their vending machines
                     ' can still be exported below.
-                    cds.DBFind(CustomerDetailList.DBFindEnum.VendorPriceListID, PL.PriceListID)
+                    cds.DBFind(CustomerDetailList.DBFindEnum.ByPriceListID, PL.PriceListID)
                     For Each cd In cds
                         allFE.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, cd.EntityID)
                         If allFE.Count > 0 Then
@@ -298,7 +298,7 @@ Public Class ucINVPriceLists
                     Next
 
                     Dim VMs As New VendingMachineList
-                    VMs.DBFind(True, VendingMachineList.DBFindEnum.PriceListID, PL.PriceListID)
+                    VMs.DBFind(True, VendingMachineList.DBFindEnum.ActiveByPricelistID, PL.PriceListID)
                     For Each VM As VendingMachine In VMs
                         ' This skips customers already exported. Adding the ID after export means
                         ' a customer with several machines on this list is exported once.
@@ -403,7 +403,7 @@ Public Class ucINVPriceLists
 
                 ' The menu uses the site's product groups and all products. Every layout choice
                 ' comes from the current user's menu options.
-                Dim OrderMenu As New rptOrderMenu
+                Dim OrderMenu As New rptOrderMenu(0)
                 OrderMenu.ProductGroups = GlobalSettings.SiteProductGroups
                 OrderMenu.Products = GlobalSettings.AllProducts
                 OrderMenu.PriceList = PL

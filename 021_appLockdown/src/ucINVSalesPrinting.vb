@@ -114,7 +114,7 @@ Public Class ucINVSalesPrinting
 
         Dim Customer As FinancialEntity
 
-        _Customers.DBFind(True, FinancialEntityList.DBFindEnum.AnyEntity_ByType, FinancialEntity.EntityGroupEnum.Customer, True)
+        _Customers.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Customer, True)
         ' Sorts by name, so the combo and the checked list both show customers in name order.
         _Customers.ActivateFilter("", "Name ASC", DataViewRowState.CurrentRows)
 
@@ -440,7 +440,7 @@ Public Class ucINVSalesPrinting
 
                 If chkVendorSales.Checked Then
                     Dim InventoryLocationList As New FinancialEntityList
-                    InventoryLocationList.DBFind(True, FinancialEntityList.DBFindEnum.ByEntityGroup, FinancialEntity.EntityGroupEnum.InventoryLocation, True)
+                    InventoryLocationList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory, True)
 
                     ' Only the first location is kept. The loop walks backwards so each Remove
                     ' leaves the lower indexes unchanged; with 3 locations it removes index 2,
@@ -448,7 +448,7 @@ Public Class ucINVSalesPrinting
                     If InventoryLocationList.Count > 1 Then
                         MsgBox("Multiple inventory locations detected.  Defaulting to the first location.", MsgBoxStyle.Information)
                         For counter As Integer = InventoryLocationList.Count - 1 To 1 Step -1
-                            InventoryLocationList(counter).Remove()
+                            InventoryLocationList.RemoveAt(counter)
                         Next
                     End If
 

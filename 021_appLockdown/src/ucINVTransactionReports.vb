@@ -122,17 +122,17 @@ Public Class ucINVTransactionReports
         ' Each checked box runs its own report, always in this order; with none checked nothing
         ' runs and no message is shown.
         If chkOnHand.Checked = True Then
-            RunInventoryTransDetailReport(Destination, _Product, _Inventory, AccountList.AccountType.ActivityQtyOnHand,
+            RunInventoryTransDetailReport(Destination, _Product, _Inventory, AccountList.AccountType.INVENTORY_QTY_ONHAND,
                                           _StartDate, _EndDate, oInventoryList)
         End If
 
         If chkAvgCost.Checked = True Then
-            RunInventoryTransDetailReport(Destination, _Product, _Inventory, AccountList.AccountType.ActivityCostPerUnit,
+            RunInventoryTransDetailReport(Destination, _Product, _Inventory, AccountList.AccountType.INVENTORY_AVERAGE_COST,
                                           _StartDate, _EndDate, oInventoryList)
         End If
 
         If chkInventoryValue.Checked = True Then
-            RunInventoryTransDetailReport(Destination, _Product, _Inventory, AccountList.AccountType.TotalTransInventory,
+            RunInventoryTransDetailReport(Destination, _Product, _Inventory, AccountList.AccountType.ASSET_INVENTORY,
                                           _StartDate, _EndDate, oInventoryList)
         End If
     End Sub

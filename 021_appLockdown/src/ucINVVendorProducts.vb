@@ -48,7 +48,7 @@ Public Class ucINVVendorProducts
 
     Private Function LoadVendors()
         ' Load the Vendors List
-        _Vendors.DBFind(True, FinancialEntityList.DBFindEnum.Find_PositiveInventoryAdjustments, FinancialEntity.EntityGroupEnum.Vendor)
+        _Vendors.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Vendor)
         ' Only active vendors are offered, sorted by name.
         _Vendors.ActivateFilter("IsActive=1", "Name ASC", DataViewRowState.CurrentRows)
         If _Vendors.Count < 1 Then
@@ -76,7 +76,7 @@ Public Class ucINVVendorProducts
     End Function
 
     Public Function LoadVendorProducts(ByVal EntityID As Integer)
-        VendorProducts.DBFind(VendorProductList.DBFindEnum.Find_VendorProductByEntityID, EntityID)
+        VendorProducts.DBFind(VendorProductList.DBFindEnum.ByEntityIDAll, EntityID)
 
         BindVendorProductGrid()
 
@@ -152,7 +152,7 @@ Public Class ucINVVendorProducts
 
         If gridVendorProducts.Selected.Rows.Count > 0 Then
             ' Rows are single-select, so the first selected row is the one clicked.
-            Dim VendorProduct As VendorProduct = VendorProducts.Find(VendorProductList.FindEnum.ByKeyID, CLng(gridVendorProducts.Selected.Rows(0).Cells("VendorProductID").Text), False)
+            Dim VendorProduct As VendorProduct = VendorProducts.Find(VendorProductList.FindEnum.ByVendorProductID, CLng(gridVendorProducts.Selected.Rows(0).Cells("VendorProductID").Text), False)
             DisplayEditProduct(VendorProduct, False)
         End If
     End Sub

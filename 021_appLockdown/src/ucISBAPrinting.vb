@@ -130,7 +130,7 @@ Public Class ucISBAPrinting
 
         ' display bank accounts
         Dim aBankAccountList As BankAccountList = New BankAccountList()
-        aBankAccountList.DBFind(BankAccountList.DBFindEnum.Saving, "0")
+        aBankAccountList.DBFind(BankAccountList.DBFindEnum.All, "0")
         Dim aBankAccount As BankAccount
 
         Dim aValueListItem As Infragistics.Win.ValueListItem

@@ -127,7 +127,7 @@ Partial Public Class ucInmate
                 ' Only the first selected row is acted on. The assignment is read again from the
                 ' database by its ID. If no record is found, nothing is changed, but the grid
                 ' still reloads.
-                TheDeletion.DBFind(RestrictionAssignmentList.DBFindEnum.Find, gridRestrictions.Selected.Rows(0).Cells("RestrictionAssignmentID").Value)
+                TheDeletion.DBFind(RestrictionAssignmentList.DBFindEnum.ByID, gridRestrictions.Selected.Rows(0).Cells("RestrictionAssignmentID").Value)
                 If TheDeletion.Count > 0 Then
                     Dim TheOne As RestrictionAssignment = TheDeletion(0)
                     ' The assignment is marked removed and updated in the database rather than
@@ -157,7 +157,7 @@ Partial Public Class ucInmate
     Private Sub DisplayDebt()
         UnpaidBills = New TransactionList
 
-        UnpaidBills.DBFind(True, TransactionList.DBFindEnum.UnpaidDebtByEntityID, Inmate.EntityID)
+        UnpaidBills.DBFind(True, TransactionList.DBFindEnum.UnclearedBillsByEntityID, Inmate.EntityID)
         gridDebt.BeginUpdate()
         ' An empty list is bound before the fresh one, so the grid lets go of its old rows. Both
         ' bindings sit inside BeginUpdate/EndUpdate, so the grid does not paint in between.
@@ -198,9 +198,9 @@ Partial Public Class ucInmate
 
     Private Sub DisplayBonds()
         Bonds = New TransactionList
-        Bonds.DBFind(True, TransactionList.DBFindEnum.BondTransactionByEntityID, Inmate.EntityID)
+        Bonds.DBFind(True, TransactionList.DBFindEnum.BondsByEntityID, Inmate.EntityID)
         Bonds.LoadDetailList()
-        BondRefundTransactions.DBFind(True, TransactionList.DBFindEnum.RefundTransactionsByEntityID, Inmate.EntityID)
+        BondRefundTransactions.DBFind(True, TransactionList.DBFindEnum.BondRefundChecksByBondEntityID, Inmate.EntityID)
         BondRefundTransactions.LoadDetailList()
 
         If _ShowAllBonds = False Then
@@ -280,7 +280,7 @@ Partial Public Class ucInmate
         ' The form opens when no signature is required, when a signature device is attached, or
         ' when the user holds the RequireSignatureForProperty permission. GetOpenBatchGUID has
         ' already been called before this check.
-        If RequiresSignature = False OrElse (RequiresSignature AndAlso GlobalSettings.UserOptions.SignatureDeviceAttached("")) OrElse GlobalSettings.CurrentUser.IsAllowed(RequireSignatureForProperty) Then
+        If RequiresSignature = False OrElse (RequiresSignature AndAlso GlobalSettings.UserOptions.SignatureDeviceAttached("")) OrElse GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.PropertyOverrides) Then
             frmProp.Resident = _Inmate
 
             ' Group views are labelled "View: " plus the group name. Any label that is not one of
@@ -301,7 +301,7 @@ Partial Public Class ucInmate
                 Dim PropToBeSigned As New ResidentPropertyList
                 ' This looks for items in this batch that have assignment status 0. Only the first
                 ' one found is passed to SignProperty.
-                PropToBeSigned.DBFind(True, ResidentPropertyList.DBFindEnum.GuidReferencesByResidentAndBatchTypeAndAssignmentStatus, BatchGUID, CInt(libLockdown.ResidentProperty.PropertyBatchTypes.New), 0)
+                PropToBeSigned.DBFind(True, ResidentPropertyList.DBFindEnum.ByGUIDReceiveBatch, BatchGUID, CInt(libLockdown.ResidentProperty.PropertyBatchTypes.New), 0)
                 If PropToBeSigned.Count > 0 Then
                     Dim SignResponse As New MsgBoxResult
                     SignResponse = MsgBox("The resident has property that requires a signature.  Would you like to sign for it now?", MsgBoxStyle.YesNo)
@@ -340,7 +340,7 @@ Partial Public Class ucInmate
         RequiresSignature = GlobalSettings.UserOptions.RequireSignatureForProperty("")
         Dim BatchGUID As Guid = GetOpenBatchGUID(CInt(_Inmate.EntityID), libLockdown.ResidentProperty.PropertyBatchTypes.New, RequiresSignature)
 
-        If RequiresSignature = False OrElse (RequiresSignature AndAlso GlobalSettings.UserOptions.SignatureDeviceAttached("")) OrElse GlobalSettings.CurrentUser.IsAllowed(RequireSignatureForProperty) Then
+        If RequiresSignature = False OrElse (RequiresSignature AndAlso GlobalSettings.UserOptions.SignatureDeviceAttached("")) OrElse GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.PropertyOverrides) Then
 
             frm.Resident = _Inmate
             frm.GUIDReceiveBatch = BatchGUID
@@ -350,7 +350,7 @@ Partial Public Class ucInmate
             propDisp = frm.ShowDialog(_ResidentPropertyList)
             If RequiresSignature Then
                 Dim PropToBeSigned As New ResidentPropertyList
-                PropToBeSigned.DBFind(True, ResidentPropertyList.DBFindEnum.GuidReferencesByResidentAndBatchTypeAndAssignmentStatus, BatchGUID, CInt(libLockdown.ResidentProperty.PropertyBatchTypes.New), 0)
+                PropToBeSigned.DBFind(True, ResidentPropertyList.DBFindEnum.ByGUIDReceiveBatch, BatchGUID, CInt(libLockdown.ResidentProperty.PropertyBatchTypes.New), 0)
                 If PropToBeSigned.Count > 0 Then
                     Dim SignResponse As New MsgBoxResult
                     SignResponse = MsgBox("The resident has property that requires a signature.  Would you like to sign for it now?", MsgBoxStyle.YesNo)
@@ -389,7 +389,7 @@ Partial Public Class ucInmate
         RequiresSignature = GlobalSettings.UserOptions.RequireSignatureForProperty("")
         BatchGUID = GetOpenBatchGUID(CInt(_Inmate.EntityID), libLockdown.ResidentProperty.PropertyBatchTypes.New, RequiresSignature)
 
-        If RequiresSignature = False OrElse (RequiresSignature AndAlso GlobalSettings.UserOptions.SignatureDeviceAttached("")) OrElse GlobalSettings.CurrentUser.IsAllowed(RequireSignatureForProperty) Then
+        If RequiresSignature = False OrElse (RequiresSignature AndAlso GlobalSettings.UserOptions.SignatureDeviceAttached("")) OrElse GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.PropertyOverrides) Then
             frmProp.Resident = _Inmate
             If lblView.Text <> ViewActivePropertyMenu AndAlso lblView.Text <> ViewReleasedPropertyMenu AndAlso lblView.Text <> ViewRetiredPropertyMenu AndAlso lblView.Text <> ViewReturnedPropertyMenu AndAlso lblView.Text <> ViewReceivedPropertyMenu Then
                 frmProp.SelectedGroup = lblView.Text.Substring(6, lblView.Text.Length - 6)
@@ -404,7 +404,7 @@ Partial Public Class ucInmate
             Loop
             If RequiresSignature Then
                 Dim PropToBeSigned As New ResidentPropertyList
-                PropToBeSigned.DBFind(True, ResidentPropertyList.DBFindEnum.GuidReferencesByResidentAndBatchTypeAndAssignmentStatus, BatchGUID, CInt(libLockdown.ResidentProperty.PropertyBatchTypes.New), 0)
+                PropToBeSigned.DBFind(True, ResidentPropertyList.DBFindEnum.ByGUIDReceiveBatch, BatchGUID, CInt(libLockdown.ResidentProperty.PropertyBatchTypes.New), 0)
                 If PropToBeSigned.Count > 0 Then
                     Dim SignResponse As New MsgBoxResult
                     SignResponse = MsgBox("The resident has property that requires a signature.  Would you like to sign for it now?", MsgBoxStyle.YesNo)
@@ -441,7 +441,7 @@ Partial Public Class ucInmate
         ElseIf lblView.Text = ViewReturnedPropertyMenu Then
             res.DBFind(True, ResidentPropertyList.DBFindEnum.ByEntityIDReturned, _Inmate.EntityID, 0, 0)
         ElseIf lblView.Text = ViewReceivedPropertyMenu Then
-            res.DBFind(True, ResidentPropertyList.DBFindEnum.Received, _Inmate.EntityID, 0, 0)
+            res.DBFind(True, ResidentPropertyList.DBFindEnum.ByEntityIDActive, _Inmate.EntityID, 0, 0)
         Else
             ' The same "View: " prefix is stripped here. If no group has that name, the search is
             ' skipped and the list shown is empty.
@@ -463,7 +463,7 @@ Partial Public Class ucInmate
         ' DisplayPropertyGroups, which builds the view menu from it.
         lblView.Text = ViewActivePropertyMenu
         _PropertyGroupList = New PropertyGroupList
-        _PropertyGroupList.DBFind(PropertyGroupList.DBFindEnum.Find, 0)
+        _PropertyGroupList.DBFind(PropertyGroupList.DBFindEnum.All, 0)
 
         Call LoadProperty("")
         Call DisplayPropertyGroups()
@@ -496,7 +496,7 @@ Partial Public Class ucInmate
     Private Sub gridPayments_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles gridPayments.DoubleClick
         ' Editing needs the DisableRecurring permission. After that, the payment must belong to
         ' the current facility, or the user must be an administrator.
-        If GlobalSettings.CurrentUser.IsAllowed(DisableRecurring) Then
+        If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ScheduledPayments) Then
             If gridPayments.Selected.Rows.Count > 0 Then
                 Dim DisableRecurringTransaction As New frmPayment
                 Dim recurring As New AutoTransactionList

@@ -28,7 +28,7 @@ Partial Public Class ucInmate
                 If ReqSig Then
                     ' Without a signature device, only a user with the signature override right
                     ' may continue. Everyone else is stopped before any item changes.
-                    If ReqSig AndAlso Not libLockdown.Globals.GlobalSettings.UserOptions.SignatureDeviceAttached AndAlso Not libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.uafPropertySignatureOverride) Then
+                    If ReqSig AndAlso Not libLockdown.Globals.GlobalSettings.UserOptions.SignatureDeviceAttached AndAlso Not libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.PropertyOverrides) Then
                         MsgBox("This station does not have a signature device attached.  You need to either attach one or use a different station to continue.")
                         Exit Sub
                     End If
@@ -84,7 +84,7 @@ Partial Public Class ucInmate
                         Dim taskProperty As New ResidentPropertyList
                         ' The lookup is limited to this batch, and signing goes through its first
                         ' row together with the batch type.
-                        taskProperty.DBFind(True, libLockdown.ResidentPropertyList.DBFindEnum.dbFindForReceiptBySigBatchGUID, batchGuid, 0, 0)
+                        taskProperty.DBFind(True, libLockdown.ResidentPropertyList.DBFindEnum.ByGUIDReceiveBatch, batchGuid, 0, 0)
                         If taskProperty.Count > 0 Then
                             Dim UserChoice1 As New MsgBoxResult
                             UserChoice1 = MsgBox("The resident has property that requires a signature.  Would you like to sign for it now?", MsgBoxStyle.YesNo)
@@ -166,7 +166,7 @@ Partial Public Class ucInmate
                 Dim batchGuid As Guid = GetOpenBatchGUID(_Inmate.EntityID, libLockdown.ResidentProperty.PropertyBatchTypes.ptReturnProperty, ReqSig)
 
                 If ReqSig Then
-                    If ReqSig AndAlso Not libLockdown.Globals.GlobalSettings.UserOptions.SignatureDeviceAttached AndAlso Not libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.uafPropertySignatureOverride) Then
+                    If ReqSig AndAlso Not libLockdown.Globals.GlobalSettings.UserOptions.SignatureDeviceAttached AndAlso Not libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.PropertyOverrides) Then
                         MsgBox("This station does not have a signature device attached.  You need to either attach one or use a different station to continue.")
                         Exit Sub
                     End If
@@ -197,7 +197,7 @@ Partial Public Class ucInmate
                         Dim taskProperty As New ResidentPropertyList
                         ' Returns are looked up by the release signature batch, not the one retire
                         ' uses.
-                        taskProperty.DBFind(True, libLockdown.ResidentPropertyList.DBFindEnum.dbFindForReceiptByRelSigBatchGUID, batchGuid, 0, 0)
+                        taskProperty.DBFind(True, libLockdown.ResidentPropertyList.DBFindEnum.ByGUIDReleaseBatch, batchGuid, 0, 0)
                         If taskProperty.Count > 0 Then
                             Dim UserChoice1 As New MsgBoxResult
                             UserChoice1 = MsgBox("The resident has property that requires a signature.  Would you like to sign for it now?", MsgBoxStyle.YesNo)
@@ -323,8 +323,8 @@ Partial Public Class ucInmate
         Dim ResidentPropertyList As New libLockdown.ResidentPropertyList
         Dim loc3 As libLockdown.Location
         Dim LocationList As New libLockdown.LocationList
-        LocationList.DBFind(True, libLockdown.LocationList.DBFindEnum.DBFindByHierarchy, 0)
-        LocationList.ActivateFilter("Type = " & libLockdown.Location.LocationType.letProperty)
+        LocationList.DBFind(True, libLockdown.LocationList.DBFindEnum.All, 0)
+        LocationList.ActivateFilter("Type = " & libLockdown.Location.LocationType.PropertyLocation1)
         cmbLoc3.Items.Clear()
         For Each loc3 In LocationList
             cmbLoc3.Items.Add(loc3.Name)
@@ -476,7 +476,7 @@ Partial Public Class ucInmate
         Dim dsLoc As DataSet
         Dim row As DataRow
 
-        dsLoc = libLockdown.FinancialEntityList.DBLoadDS(libLockdown.FinancialEntityList.DBLoadEnum.Jurisdiction)
+        dsLoc = libLockdown.FinancialEntityList.DBLoadDS(libLockdown.FinancialEntityList.DBLoadEnum.Jurisdiction, Nothing, Nothing, Nothing)
 
         cmbJurisdiction.Items.Clear()
         For Each row In dsLoc.Tables(0).Rows
@@ -494,7 +494,7 @@ Partial Public Class ucInmate
         Dim dsLoc As DataSet
         Dim row As DataRow
 
-        dsLoc = libLockdown.FinancialEntityList.DBLoadDS(libLockdown.FinancialEntityList.DBLoadEnum.EMType)
+        dsLoc = libLockdown.FinancialEntityList.DBLoadDS(libLockdown.FinancialEntityList.DBLoadEnum.EMType, Nothing, Nothing, Nothing)
 
         cmbEMType.Items.Clear()
         For Each row In dsLoc.Tables(0).Rows

@@ -75,7 +75,7 @@ Partial Public Class ucInmate
                 sceInterface = ServiceWrappers.GetSmartCardError()
                 modSmartCards.ReadSmartCard(sceInterface)
 
-                If sceInterface.ErrorCode <> CType(libLockdown.ISmartCardErrorsInterface.ErrorCodeEnum.None, libLockdown.ISmartCardErrorsInterface.ErrorCodeEnum) Then
+                If sceInterface.ErrorCode <> libLockdown.ISmartCardErrorsInterface.SmartCardErrorEnum.Success Then
                     'Don't show Multiple card errors (not an error condition).
                     If sceInterface.ErrorMessage.IndexOf("Multiple") = -1 Then
                         MessageBox.Show("Card Read Error: " & sceInterface.ErrorMessage)
@@ -134,7 +134,7 @@ Partial Public Class ucInmate
                     If oContact.IsNew Then
                         'Save Contact
                         oContact.EntityID = _Inmate.EntityID
-                        oContact.Type = Contact.ContactType.ADDRESS
+                        oContact.Type = Contact.ContactType.Primary
                         oContact.FirstName = "Resident Address"
                         oContact.DBNew(Nothing)
                     Else
@@ -166,7 +166,7 @@ Partial Public Class ucInmate
         ' Any code that turns Save on is reverted at once for users without the change-information
         ' right. Setting Enabled to False raises this event again, but Save is then off, so it
         ' does not loop.
-        If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.InmateChangeInformation) AndAlso Me.cmdSave.Enabled Then
+        If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.EditResidents) AndAlso Me.cmdSave.Enabled Then
             Me.cmdSave.Enabled = False
         End If
 

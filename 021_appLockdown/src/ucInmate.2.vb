@@ -51,7 +51,7 @@ Partial Public Class ucInmate
         _bExplorerBarToolClicked = False
         BondRefundTransactions = New TransactionList()
         _PaymentPlansEnabled = False
-        _DebtLetterMode = FinancialEntity.DebtLetterTypes.Standard
+        _DebtLetterMode = FinancialEntity.DebtLetterTypes.First
         _EMOfficers = New UserList()
         _ReleasedCreditCards = New ArrayList()
         InitializeComponent()

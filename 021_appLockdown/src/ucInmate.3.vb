@@ -70,7 +70,7 @@ Partial Public Class ucInmate
         UcAccountFind1.Focus()
 
         'Set the option to let the search display inactive accounts
-        If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.Inmate_Financial_Full Or User.UserAccessFlag.Inmate_Financial_EditFinancialEntries Or User.UserAccessFlag.FinancialEntryAccess) = False Then 'If not a system administrator...
+        If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ViewClosedAccounts Or User.UserAccessFlag.ViewClosedAccounts Or User.UserAccessFlag.ViewClosedAccounts) = False Then 'If not a system administrator...
             'Force users NOT to be able to see inactive residents
             UcAccountFind1.DisplayInactive = False
             ' This stops the user from turning the inactive search back on.
@@ -106,7 +106,7 @@ Partial Public Class ucInmate
         UltraExplorerBar1.Refresh()
 
         'Load the lists
-        _EMOfficers.DBFind(UserList.DBFindEnum.ShowAll, 0)
+        _EMOfficers.DBFind(UserList.DBFindEnum.AllUsers, 0)
 
         UpdateLocationDisplay()
         UpdateGenderDisplay()
@@ -173,7 +173,7 @@ Partial Public Class ucInmate
             chkAllTripsDebt.Visible = True
 
             ' The checkbox captions follow the export format, either SDC or TRIP.
-            If GlobalSettings.UserOptions.DebtExportFormat = TRIPFormat.SDCExport Then
+            If GlobalSettings.UserOptions.DebtExportFormat = DebtExportFormat.SDC Then
                 chkTripDebtReport.Text = "SDC Debt"
                 chkAllTripsDebt.Text = "All SDC Debts"
             Else
@@ -327,7 +327,7 @@ Partial Public Class ucInmate
     Private Sub LoadBankAccounts()
         Dim theBankAccountList As New BankAccountList
         Dim theitem As Infragistics.Win.ValueListItem
-        theBankAccountList.DBFind(BankAccountList.DBFindEnum.ShowActive, "0")
+        theBankAccountList.DBFind(BankAccountList.DBFindEnum.All, "0")
 
         cmbBankAccount.Items.Clear()
         cmbBankAccount.Visible = True

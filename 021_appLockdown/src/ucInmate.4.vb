@@ -36,7 +36,7 @@ Partial Public Class ucInmate
         End If
 
         'if the user can print inmate pins and phone interface is disable print pins item
-        If Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.EditBatch) OrElse Not GlobalSettings.UserOptions.PhoneInterfaceEnabled Then
+        If Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.PhonePinReports) OrElse Not GlobalSettings.UserOptions.PhoneInterfaceEnabled Then
             UltraExplorerBar1.Groups("Reports").Items("Print Phone Pin").Visible = False
         End If
 
@@ -47,7 +47,7 @@ Partial Public Class ucInmate
         End If
 
         ' The group needs work-release debit and debit cards both enabled, plus MaximumSecurity.
-        If Not (GlobalSettings.UserOptions.DebitWorkReleaseEnabled AndAlso GlobalSettings.UserOptions.DebitCardsEnabled) OrElse Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.MaximumSecurity) Then
+        If Not (GlobalSettings.UserOptions.DebitWorkReleaseEnabled AndAlso GlobalSettings.UserOptions.DebitCardsEnabled) OrElse Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.WRDebitCards) Then
             UltraExplorerBar1.Groups("WR Debit Card").Visible = False
         End If
 
@@ -72,7 +72,7 @@ Partial Public Class ucInmate
                 ' designer state. Without EnterBookingID the box is hidden, but both labels stay
                 ' visible.
                 If GlobalSettings.UserOptions.RequireBookingID Then
-                    If objCurrentUser.IsAllowed(User.UserAccessFlag.EnterBookingID) Then
+                    If objCurrentUser.IsAllowed(User.UserAccessFlag.EditBookingIDs) Then
                         txtBookingID.Enabled = True
                         picBookingIDEdit.Visible = True
                     Else
@@ -90,7 +90,7 @@ Partial Public Class ucInmate
 
 
         'disable items from the explorer bar (rest of system disabled automatically)
-        If Not objCurrentUser.IsAllowed(User.UserAccessFlag.TransactionsAdd) Then
+        If Not objCurrentUser.IsAllowed(User.UserAccessFlag.Billing) Then
             ' Payment buttons are only disabled here. The check further down hides them when
             ' either TransactionsAdd or AddDebitPayment is missing.
             UltraExplorerBar1.Groups("Transactions").Items("Billing").Visible = False
@@ -105,7 +105,7 @@ Partial Public Class ucInmate
             cmdDisablePayment.Enabled = False
         End If
 
-        If Not objCurrentUser.IsAllowed(User.UserAccessFlag.EditTrustExpense) Then
+        If Not objCurrentUser.IsAllowed(User.UserAccessFlag.ResetPhonePins) Then
             lblResetPhonePassword.Visible = False
         End If
 
@@ -117,7 +117,7 @@ Partial Public Class ucInmate
             ' The letter shows only if its template is found. With shared folders, that means the
             ' configured path exists on disk. Otherwise it means SharedDocument holds a DOCX under
             ' the TRIP debt-letter name at the configured priority.
-            If (GlobalSettings.StationConfig.AllowSharedFolders AndAlso Not File.Exists(GlobalSettings.UserOptions.TRIPDebtLetter)) OrElse (Not GlobalSettings.StationConfig.AllowSharedFolders AndAlso Not SharedDocument.Exists(SharedDocument.DebtLetterFileNames.TRIPDebtLetter, SharedDocument.FileTypes.DOCX, GlobalSettings.UserOptions.TRIPDebtLetterPriority)) Then
+            If (GlobalSettings.StationConfig.AllowSharedFolders AndAlso Not File.Exists(GlobalSettings.UserOptions.TRIPDebtLetter)) OrElse (Not GlobalSettings.StationConfig.AllowSharedFolders AndAlso Not SharedDocument.Exists(SharedDocument.DebtLetterFileNames.TRIPDebtLetter, SharedDocument.FileTypes.DebtLetter, GlobalSettings.UserOptions.TRIPDebtLetterPriority)) Then
 
                 UltraExplorerBar1.Groups("TRIP Tasks").Items("TRIPCertLetter").Visible = False
             Else
@@ -141,7 +141,7 @@ Partial Public Class ucInmate
             UltraExplorerBar1.Groups("Transactions").Items("Savings Transfer").Visible = False
         End If
 
-        If Not objCurrentUser.IsAllowed(User.UserAccessFlag.Waive) Then
+        If Not objCurrentUser.IsAllowed(User.UserAccessFlag.AutoTransactionWaivers) Then
             UltraExplorerBar1.Groups("Debt Tasks").Items("Waive").Visible = False
         End If
 
@@ -149,7 +149,7 @@ Partial Public Class ucInmate
             UltraExplorerBar1.Groups("Transactions").Items("Combo Bill").Visible = False
         End If
 
-        If Not objCurrentUser.IsAllowed(User.UserAccessFlag.TransactionsReceive) Then
+        If Not objCurrentUser.IsAllowed(User.UserAccessFlag.ReceiveMoney) Then
             UltraExplorerBar1.Groups("Transactions").Items("Receive Money").Visible = False
             UltraExplorerBar1.Groups("Transactions").Items("Kiosk Entry").Visible = False
             UltraExplorerBar1.Groups("Debt Tasks").Items("Payment").Visible = False
@@ -159,7 +159,7 @@ Partial Public Class ucInmate
 
         ' Receive And Bill needs both transaction rights and the option. Losing either right alone
         ' hides it.
-        If Not (objCurrentUser.IsAllowed(User.UserAccessFlag.TransactionsAdd) AndAlso objCurrentUser.IsAllowed(User.UserAccessFlag.TransactionsReceive)) OrElse Not GlobalSettings.UserOptions.ReceiveAndBillEnabled Then
+        If Not (objCurrentUser.IsAllowed(User.UserAccessFlag.Billing) AndAlso objCurrentUser.IsAllowed(User.UserAccessFlag.ReceiveMoney)) OrElse Not GlobalSettings.UserOptions.ReceiveAndBillEnabled Then
             UltraExplorerBar1.Groups("Transactions").Items("Receive And Bill").Visible = False
         End If
 
@@ -167,7 +167,7 @@ Partial Public Class ucInmate
             UltraExplorerBar1.Groups("Transactions").Items("Sell Crafts").Visible = False
         End If
 
-        If Not objCurrentUser.IsAllowed(User.UserAccessFlag.TransactionsRelease) Then
+        If Not objCurrentUser.IsAllowed(User.UserAccessFlag.Release) Then
             UltraExplorerBar1.Groups("Transactions").Items("Release").Visible = False
             UltraExplorerBar1.Groups("Transactions").Items("Close").Visible = False
         End If
@@ -176,7 +176,7 @@ Partial Public Class ucInmate
             UltraExplorerBar1.Groups("Transactions").Items("Write Checks").Visible = False
         End If
 
-        If Not GlobalSettings.UserOptions.DebitCardsEnabled Or Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.PriveledgedInput) Then
+        If Not GlobalSettings.UserOptions.DebitCardsEnabled Or Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.DebitCards) Then
             UltraExplorerBar1.Groups("Transactions").Items("Debit Disburse").Visible = False
         Else
             ' Debit Disburse is set both ways here, so this block alone decides it. It shows only
@@ -205,7 +205,7 @@ Partial Public Class ucInmate
             ' contact.
             UltraExplorerBar1.Groups("Transactions").Items("Plan Agreement Form").Visible = False
         Else
-            If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.EditPersonal) Then
+            If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.EditResidents) Then
                 ' _Inmate must be loaded before this runs whenever plans are enabled and the user
                 ' has EditPersonal. The agreement form shows only for an inmate who is not active.
                 If Not _Inmate.IsActive Then
@@ -218,11 +218,11 @@ Partial Public Class ucInmate
             End If
         End If
 
-        If Not objCurrentUser.IsAllowed(User.UserAccessFlag.ManualTransactions) Then
+        If Not objCurrentUser.IsAllowed(User.UserAccessFlag.DebtWriteOffs) Then
             UltraExplorerBar1.Groups("Debt Tasks").Items("Writeoff").Visible = False
         End If
 
-        If Not objCurrentUser.IsAllowed(User.UserAccessFlag.TransactionsAdd) Or Not objCurrentUser.IsAllowed(User.UserAccessFlag.AddDebitPayment) Then
+        If Not objCurrentUser.IsAllowed(User.UserAccessFlag.Billing) Or Not objCurrentUser.IsAllowed(User.UserAccessFlag.ScheduledPayments) Then
             cmdNewPayment.Visible = False
             cmdDisablePayment.Visible = False
         End If
@@ -238,7 +238,7 @@ Partial Public Class ucInmate
             End If
         End If
 
-        If Not objCurrentUser.IsAllowed(User.UserAccessFlag.BondAdd) Then
+        If Not objCurrentUser.IsAllowed(User.UserAccessFlag.BondEdit) Then
             cmdNewBond.Visible = False
             UltraExplorerBar1.Groups("Bond Tasks").Items("Cancel Bond").Visible = False
         End If
@@ -265,14 +265,14 @@ Partial Public Class ucInmate
         End If
 
         ' Without EditPersonal, New Bond is hidden even for a user who has BondAdd.
-        If Not objCurrentUser.IsAllowed(User.UserAccessFlag.EditPersonal) Then
+        If Not objCurrentUser.IsAllowed(User.UserAccessFlag.EditResidents) Then
             cmdSave.Enabled = False
             cmdAssignRestriction.Enabled = False
             cmdDeleteRestriction.Enabled = False
             cmdNewBond.Visible = False
         End If
 
-        If Not objCurrentUser.IsAllowed(User.UserAccessFlag.AssignJobs) Then
+        If Not objCurrentUser.IsAllowed(User.UserAccessFlag.PayrollJobEdit) Then
             cmdNewJobAssignment.Visible = False
         End If
 
@@ -283,11 +283,11 @@ Partial Public Class ucInmate
             UltraTabControl1.Tabs("Holds").Visible = True
         End If
 
-        If Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.EditBatch) Then
+        If Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.PhonePinReports) Then
             chkPinHistory.Visible = False
         End If
 
-        If Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.EnableEnableDisablesystemhold) Then
+        If Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CreateHolds) Then
             cmdNewHold.Enabled = False
         End If
 
@@ -319,7 +319,7 @@ Partial Public Class ucInmate
         ' AndAlso stops early, so funds are loaded only when the option, a fund ID above 0 and the
         ' add-on right all hold.
         If GlobalSettings.UserOptions.PreBookingEnabled AndAlso GlobalSettings.UserOptions.PreBookingFundID > 0 _
-            AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.AccessAddonFeaures) Then
+            AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.PreBooking) Then
             GlobalSettings.LoadSiteFunds()
             Dim objFundToTransferTo As FinancialEntity = GlobalSettings.SiteFunds.Find(GlobalSettings.UserOptions.PreBookingFundID)
 

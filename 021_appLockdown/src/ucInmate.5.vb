@@ -54,7 +54,7 @@ Partial Public Class ucInmate
             chkSavings.Visible = True
             ' The checkbox shows whenever savings is enabled. Only users with savings access also
             ' see the label.
-            If libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.SavingsAccountsAccess) Then
+            If libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.SavingsTransfers) Then
                 lblSavings.Visible = True
             Else
                 lblSavings.Visible = False

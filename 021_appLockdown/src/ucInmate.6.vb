@@ -355,9 +355,9 @@ Partial Public Class ucInmate
     Private Sub LoadContact()
         ' Nothing is queried or cleared unless the address section is showing.
         If Me.lblAddress.Visible Then
-            _Contacts.DBFind(ContactList.DBFindEnum.AccountNumberAndType, _
+            _Contacts.DBFind(ContactList.DBFindEnum.ByEntityIDAndType, _
                                 _Inmate.EntityID, _
-                                Contact.ContactType.HOME)
+                                Contact.ContactType.Primary)
             ' Only the first HOME contact is used. For a new record the fields are cleared even if
             ' a contact was found. LoadedContact is left Nothing whenever no existing contact is
             ' on screen.
@@ -420,7 +420,7 @@ Partial Public Class ucInmate
 
         NewItem = New Infragistics.Win.ValueListItem
         NewItem.DisplayText = "Indian"
-        NewItem.DataValue = FinancialEntity.EthnicGroupEnum.Indian
+        NewItem.DataValue = FinancialEntity.EthnicGroupEnum.East_Indian
         cmbEthnic.Items.Add(NewItem)
 
         NewItem = New Infragistics.Win.ValueListItem
@@ -455,7 +455,7 @@ Partial Public Class ucInmate
         ' Without the release right the three items are left untouched, keeping whatever
         ' visibility they already had. The group and item keys must match those set on the
         ' explorer bar.
-        If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.eReleaseResident) Then
+        If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.Release) Then
             ' Release and Close are offered only for active residents, and Reopen only for
             ' inactive ones.
             If _Inmate.IsActive Then

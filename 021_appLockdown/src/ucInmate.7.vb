@@ -31,7 +31,7 @@ Partial Public Class ucInmate
                 EnableCardEvents()
                 ShowMainBar()
                 ' Menu item to launch the card enrollment screen goes here because there is no way for using the Add event if they've created an account
-                If GlobalSettings.UserOptions.DebitWorkReleaseEnabled AndAlso GlobalSettings.UserOptions.DebitCardsEnabled AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.WorkReleaseWageReports) Then
+                If GlobalSettings.UserOptions.DebitWorkReleaseEnabled AndAlso GlobalSettings.UserOptions.DebitCardsEnabled AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.WRDebitCards) Then
                     UltraExplorerBar1.Groups("WR Debit Card").Visible = True
                     ' DebitCardLibrary 0 shows Enroll and Graduate, and 1 shows Store Card. Any
                     ' other value shows the group with none of these three items.
@@ -65,7 +65,7 @@ Partial Public Class ucInmate
                     Else
                         UltraExplorerBar1.Groups("Common Tasks").Items("PreBookingDetails").Visible = False
                     End If
-                    If Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CanFixTransaction) Then UltraExplorerBar1.Groups("Common Tasks").Items("FixTransaction").Visible = False Else UltraExplorerBar1.Groups("Common Tasks").Items("FixTransaction").Visible = True
+                    If Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.FixMyTrans) Then UltraExplorerBar1.Groups("Common Tasks").Items("FixTransaction").Visible = False Else UltraExplorerBar1.Groups("Common Tasks").Items("FixTransaction").Visible = True
                     If Not (GlobalSettings.UserOptions.EnableHoldInterface = True AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.RemoveHolds)) Then UltraExplorerBar1.Groups("Common Tasks").Items("Release Hold").Visible = False Else UltraExplorerBar1.Groups("Common Tasks").Items("Release Hold").Visible = True
                     UltraExplorerBar1.Groups("Common Tasks").Items("Release All Holds").Visible = False
                     If GlobalSettings.UserOptions.PrintOptions.PrintWindowReceipt Then UltraExplorerBar1.Groups("Common Tasks").Items("Window Receipt").Visible = True Else UltraExplorerBar1.Groups("Common Tasks").Items("Window Receipt").Visible = False
@@ -90,7 +90,7 @@ Partial Public Class ucInmate
                 UltraExplorerBar1.Groups("Debt Tasks").Expanded = True
                 ' Pay With Hold needs the hold interface plus the place-holds, release-holds and
                 ' debt-payment rights all together.
-                If GlobalSettings.UserOptions.EnableHoldInterface = True AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CreateHolds) AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.RemoveHolds) AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.DebtPayments) Then UltraExplorerBar1.Groups("Debt Tasks").Items("Pay With Hold").Visible = True Else UltraExplorerBar1.Groups("Debt Tasks").Items("Pay With Hold").Visible = False
+                If GlobalSettings.UserOptions.EnableHoldInterface = True AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CreateHolds) AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.RemoveHolds) AndAlso GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ReceiveMoney) Then UltraExplorerBar1.Groups("Debt Tasks").Items("Pay With Hold").Visible = True Else UltraExplorerBar1.Groups("Debt Tasks").Items("Pay With Hold").Visible = False
                 UltraExplorerBar1.Groups("Debt Tasks").Items("Payment").Visible = True
                 UltraExplorerBar1.Groups("Debt Tasks").Items("Writeoff").Visible = True
                 UltraExplorerBar1.Groups("Debt Tasks").Items("SendToCollection").Visible = True
@@ -100,7 +100,7 @@ Partial Public Class ucInmate
                 If Not GlobalSettings.UserOptions.EnableBookingKiosk Then UltraExplorerBar1.Groups("Debt Tasks").Items("Kiosk Entry1").Visible = False Else UltraExplorerBar1.Groups("Debt Tasks").Items("Kiosk Entry1").Visible = True
                 ' This must come after the unconditional True set above, because this line has the
                 ' final say for SendToCollection.
-                If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.SendToCollection) Then UltraExplorerBar1.Groups("Debt Tasks").Items("SendToCollection").Visible = True Else UltraExplorerBar1.Groups("Debt Tasks").Items("SendToCollection").Visible = False
+                If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CollectionAgencyDebtTransfer) Then UltraExplorerBar1.Groups("Debt Tasks").Items("SendToCollection").Visible = True Else UltraExplorerBar1.Groups("Debt Tasks").Items("SendToCollection").Visible = False
                 If GlobalSettings.UserOptions.TripOrSDCEnabled Then
                     UltraExplorerBar1.Groups("TRIP Tasks").Visible = True
                     UltraExplorerBar1.Groups("TRIP Tasks").Expanded = True
@@ -158,7 +158,7 @@ Partial Public Class ucInmate
                 UltraExplorerBar1.Groups("Common Tasks").Items("Pay Stub").Visible = False
                 UltraExplorerBar1.Groups("Common Tasks").Items("Window Receipt").Visible = False
                 UltraExplorerBar1.Groups("Common Tasks").Items("PreBookingDetails").Visible = False
-                If Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CanFixTransaction) Then UltraExplorerBar1.Groups("Common Tasks").Items("FixTransaction").Visible = False Else UltraExplorerBar1.Groups("Common Tasks").Items("FixTransaction").Visible = True
+                If Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.FixMyTrans) Then UltraExplorerBar1.Groups("Common Tasks").Items("FixTransaction").Visible = False Else UltraExplorerBar1.Groups("Common Tasks").Items("FixTransaction").Visible = True
                 StartHoldsTab()
             Case "Reports"
                 UltraExplorerBar1.Groups("Common Tasks").Visible = True
@@ -242,10 +242,10 @@ Partial Public Class ucInmate
             ' Day and month are both 1, so this string converts to the same date under month-first
             ' and day-first cultures.
             tmpStartDate = "1/1/1990"
-            tmpTransList.DBFind(True, TransactionList.DBFindEnum.FindByFinancialEntityID, _Inmate.EntityID)
+            tmpTransList.DBFind(True, TransactionList.DBFindEnum.ByEntityID_ALL, _Inmate.EntityID)
             If tmpTransList.Count > 0 Then
                 For Each tmpTrans In tmpTransList
-                    If tmpTrans.Type = Transaction.TransactionType.TrustDeposit And Not tmpTrans.IsVoided = True Then
+                    If tmpTrans.Type = Transaction.TransactionType.Add And Not tmpTrans.IsVoided = True Then
                         If tmpStartDate < tmpTrans.DatePosted Then
                             tmpStartDate = tmpTrans.DatePosted
                         End If
@@ -322,11 +322,11 @@ Partial Public Class ucInmate
         Dim tmpBonds As New TransactionList
         ' A new list is filled on each call. _Inmate must be set here, and its EntityID is not
         ' checked first.
-        tmpBonds.DBFind(True, TransactionList.DBFindEnum.OpenBondsForEntity, _Inmate.EntityID)
+        tmpBonds.DBFind(True, TransactionList.DBFindEnum.BondsActiveByEntityID, _Inmate.EntityID)
 
         If tmpBonds.Count > 0 Then
             If (releaseWithActiveBonds = True) AndAlso (closeBonds = True) Then
-                If GlobalSettings.CurrentUser.IsPersonalAllowed(User.UserAccessFlag.ClosePersonalBonds) Then
+                If GlobalSettings.CurrentUser.IsPersonalAllowed(User.UserAccessFlag.BondEdit) Then
                     Dim UserResponse As MsgBoxResult = MsgBox("There are bonds on this account which will be closed during the " & Action.ToLower & ". Continue?", MsgBoxStyle.YesNo, "Confirm " & Action)
                     If UserResponse = MsgBoxResult.Yes Then
                         rVal = True

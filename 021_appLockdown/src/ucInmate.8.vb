@@ -224,7 +224,7 @@ Partial Public Class ucInmate
                                 If bCanContinue Then
                                     'this section added to alert users if there is an bond cancelled within the last hour
                                     Dim bondCancellationTransaction As New TransactionList
-                                    bondCancellationTransaction.DBFind(True, TransactionList.DBFindEnum.BondCancelsByParentEntity, _Inmate.EntityID)
+                                    bondCancellationTransaction.DBFind(True, TransactionList.DBFindEnum.BondsRecentlyCancelledByEntityID, _Inmate.EntityID)
 
                                     ' Any row returned needs an explicit confirmation, and only
                                     ' Yes continues.
@@ -240,7 +240,7 @@ Partial Public Class ucInmate
                                         End If
                                     End If
                                     Dim tl As New TransactionList
-                                    tl.DBFind(True, TransactionList.DBFindEnum.Holds, Inmate.EntityID)
+                                    tl.DBFind(True, TransactionList.DBFindEnum.UnreleasedHoldsByEntityID, Inmate.EntityID)
                                     ' Unreleased holds are reported but do not stop the release.
                                     If tl.Count > 0 Then
                                         MessageBox.Show("This inmate has unreleased holds.", "Lockdown")
@@ -274,14 +274,14 @@ Partial Public Class ucInmate
                                             ' signature device can go on only for a user with the
                                             ' AcceptMilitaryFormattedForms flag. For anyone else
                                             ' the release ends here.
-                                            If bResidentPropertyReleased AndAlso Not Globals.GlobalSettings.UserOptions.SignatureDeviceAttached AndAlso Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.AcceptMilitaryFormattedForms) Then
+                                            If bResidentPropertyReleased AndAlso Not Globals.GlobalSettings.UserOptions.SignatureDeviceAttached AndAlso Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.PropertyOverrides) Then
                                                 MsgBox("This station does not have a signature device attached.  You need to either attach one or use a different station to continue.")
                                                 Exit Sub
                                             End If
 
                                             ' Release property
                                             Dim groups As New PropertyGroupList
-                                            groups.DBFind(PropertyGroupList.DBFindEnum.ByIDList, proplist.BuildIDList)
+                                            groups.DBFind(PropertyGroupList.DBFindEnum.ByIDList, proplist.BuildIDList(ResidentPropertyList.IDListTypeEnum.PropertyGroupID))
                                             Dim sbIventoryTrackedGroups As New System.Text.StringBuilder
                                             For Each grp As PropertyGroup In groups
                                                 If grp.IsInventoryTracked Then
@@ -498,7 +498,7 @@ Partial Public Class ucInmate
                                 If bCanContinue Then
 
                                     Dim creditList As New InvoiceDetailList()
-                                    creditList.DBFind(True, InvoiceDetailList.DBFindEnum.ResidentID, _Inmate.EntityID)
+                                    creditList.DBFind(True, InvoiceDetailList.DBFindEnum.ByOrderingEntity, _Inmate.EntityID)
                                     ' Any invoice detail row for the resident blocks the close.
                                     ' The Finally block still clears _ReleaseInProgress.
                                     If creditList.Count > 0 Then
@@ -569,7 +569,7 @@ Partial Public Class ucInmate
                             End If
                             ' The Spillman46Atlas interface step runs before the entity is
                             ' reopened.
-                            If Globals.GlobalSettings.UserOptions.CurrentLANDAVELInterface = TFFileIOBase.Interfaces.Spillman46Atlas Then
+                            If Globals.GlobalSettings.UserOptions.CurrentLANDAVELInterface = TFFileIOBase.Interfaces.SpillmanWS46 Then
                                 Spillman46Reopen()
                             End If
                             Dim TrnID As Long = _Inmate.ReopenEntity(bAdmitKit, bSecondAdmitKit)
@@ -613,7 +613,7 @@ Partial Public Class ucInmate
                             ' transaction was looked up.
                             If UcTransactionList1.gridTransactions.Selected.Rows.Count > 1 Then
                                 MsgBox("Select a single payroll transaction to view a pay stub.")
-                            ElseIf trList(0).Type <> Transaction.TransactionType.DepositBill Or trList(0).BillType <> Transaction.BillTypeEnum.Payroll_Paycheck Then
+                            ElseIf trList(0).Type <> Transaction.TransactionType.Bill Or trList(0).BillType <> Transaction.BillTypeEnum.ResidentPayroll Then
                                 MsgBox("You must select a payroll payment to view a pay stub")
                             Else
                                 RunPayStubReport(ViewPrintEnum.View, trList)
@@ -631,7 +631,7 @@ Partial Public Class ucInmate
                             MsgBox("First click on the debt transfer transaction you want to export.")
                         Else
                             trList.DBFind(True, TransactionList.DBFindEnum.TransactionByID, UcTransactionList1.SelectedTransaction.TransactionID)
-                            If trList(0).Type <> Transaction.TransactionType.DebtTransfer Then
+                            If trList(0).Type <> Transaction.TransactionType.ResidentDebtTransfer Then
                                 MsgBox("You must select a debt transfer transaction to export to the collection agency.")
                             End If
                         End If
@@ -724,7 +724,7 @@ Partial Public Class ucInmate
                                 Next
                                 trindex = trindex.TrimEnd(","c)
                                 trindex &= ")"
-                                trList.DBFind(True, TransactionList.DBFindEnum.DebtChildren, trindex)
+                                trList.DBFind(True, TransactionList.DBFindEnum.TransactionIDInList, trindex)
                                 If trList.Count = 0 Then
                                     MsgBox("First click on the transaction you want to fix.")
                                 Else
@@ -766,7 +766,7 @@ Partial Public Class ucInmate
                                 Dim invd As New InvoiceDetailList
 
                                 fl.DBFind(False, FinancialEntityList.DBFindEnum.EntityID, _Inmate.EntityID)
-                                invd.DBFind(True, InvoiceDetailList.DBFindEnum.ParentID, UcOrderList1.SelectedInvoice.InvoiceID)
+                                invd.DBFind(True, InvoiceDetailList.DBFindEnum.ByInvoiceID, UcOrderList1.SelectedInvoice.InvoiceID)
 
                                 RunPrintInvoiceReceipts(ViewPrintEnum.Print, modReports.SortOrder.ByID, UcOrderList1.SelectedInvoice, fl, invd)
                             Else
@@ -789,7 +789,7 @@ Partial Public Class ucInmate
                                     If UcTransactionList1.gridTransactions.Selected.Rows.Count > 1 Then
                                         MsgBox("Select a single hold transaction.")
                                     Else
-                                        If UcTransactionList1.SelectedTransaction.Type <> Transaction.TransactionType.InvoiceHold Then
+                                        If UcTransactionList1.SelectedTransaction.Type <> Transaction.TransactionType.HeldFundsXFER Then
                                             MsgBox("Only Hold transactions can be released this way.", MsgBoxStyle.Exclamation)
                                         Else
                                             ' ReleaseHold returns the ID of the release
@@ -834,7 +834,7 @@ Partial Public Class ucInmate
                             End If
 
                             If Holds Is Nothing Then
-                                Holds.DBFind(True, TransactionList.DBFindEnum.Holds, Inmate.EntityID)
+                                Holds.DBFind(True, TransactionList.DBFindEnum.UnreleasedHoldsByEntityID, Inmate.EntityID)
                             End If
 
                             If Holds.Count = 0 Then
@@ -858,7 +858,7 @@ Partial Public Class ucInmate
                             MessageBox.Show("Please select a transaction.", "Lockdown")
                         ElseIf UcTransactionList1.gridTransactions.Selected.Rows.Count > 1 Then
                             MsgBox("Please select a single transaction.")
-                        ElseIf UcTransactionList1.SelectedTransaction.Type <> Transaction.TransactionType.DepositCash And (UcTransactionList1.SelectedTransaction.Type = Transaction.TransactionType.DepositBill And UcTransactionList1.SelectedTransaction.BillType <> Transaction.BillTypeEnum.TransferSSACombo) Then
+                        ElseIf UcTransactionList1.SelectedTransaction.Type <> Transaction.TransactionType.Add And (UcTransactionList1.SelectedTransaction.Type = Transaction.TransactionType.Bill And UcTransactionList1.SelectedTransaction.BillType <> Transaction.BillTypeEnum.TransferSSACombo) Then
                             MessageBox.Show("Please select an Add transaction to export.")
                         Else
 
@@ -894,7 +894,7 @@ Partial Public Class ucInmate
                         ' The range covers whole days: the start date runs from midnight and the
                         ' end date up to 11:59:59 PM. Picking the same day for both covers that
                         ' entire day.
-                        RunBalanceReport(ViewPrintEnum.View, _Inmate, CDate(CDate(dtStartDate.Value).ToShortDateString & " 12:00:00 AM"), CDate(CDate(dtEndDate.Value).ToShortDateString & " 11:59:59 PM"), False, Globals.GlobalSettings.CashDrawer.BankAccountID, False, True)
+                        RunBalanceReport(ViewPrintEnum.View, _Inmate, CDate(CDate(dtStartDate.Value).ToShortDateString & " 12:00:00 AM"), CDate(CDate(dtEndDate.Value).ToShortDateString & " 11:59:59 PM"), False, Globals.GlobalSettings.CashDrawer.BankAccountID)
 
                     Case "Balance Detail"
                         If Not _Inmate.IsSSNValid Then
@@ -1062,7 +1062,7 @@ Partial Public Class ucInmate
                                 If bContinue Then
                                     Dim holdIDs As String = holdsDlg.TransactionIDs
                                     Dim holdList As New TransactionList
-                                    holdList.DBFind(False, TransactionList.DBFindEnum.DebtChildren, holdIDs)
+                                    holdList.DBFind(False, TransactionList.DBFindEnum.TransactionIDInList, holdIDs)
                                     If holdList.Count > 0 Then
                                         holdList.LoadDetailList()
                                         Dim bWindowReceipt As Boolean = False
@@ -1240,7 +1240,7 @@ Partial Public Class ucInmate
                         ' Transfers are refused only when both savings options are off and both
                         ' savings balances are zero. Money already in savings can still be moved
                         ' after savings is turned off.
-                        If Not Inmate.SavingsEnabled AndAlso Not Globals.GlobalSettings.UserOptions.VoluntarySavingsEnabled AndAlso Inmate.GetResidentAccountBalance(ResidentBalanceType.ResidentBalanceTypeEnum.Savings, Inmate.ActualSavingsBankAccountID) = 0 AndAlso Inmate.GetResidentAccountBalance(ResidentBalanceType.ResidentBalanceTypeEnum.VoluntarySavings, Inmate.ActualSavingsBankAccountID) = 0 Then
+                        If Not Inmate.SavingsEnabled AndAlso Not Globals.GlobalSettings.UserOptions.VoluntarySavingsEnabled AndAlso Inmate.GetResidentAccountBalance(ResidentBalanceType.ResidentBalanceTypeEnum.Savings, Inmate.ActualSavingsBankAccountID) = 0 AndAlso Inmate.GetResidentAccountBalance(ResidentBalanceType.ResidentBalanceTypeEnum.SavingsSecondary, Inmate.ActualSavingsBankAccountID) = 0 Then
                             ' A ticked savings box on an unsaved resident means the setting has
                             ' not been stored yet.
                             If chkSavings.Checked Then
@@ -1360,7 +1360,7 @@ Partial Public Class ucInmate
                                                     ' Permission is checked only after the amount is
                                                     ' entered. A user without it still sees the amount
                                                     ' prompt for each bond.
-                                                    If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.PayOffBonds) Then
+                                                    If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.BondPayments) Then
                                                         ' The payment is taken against the resident's
                                                         ' primary bank account.
                                                         Dim paymentID As Object = Transaction.BondPayment(bond, Nothing, bondPayAmount, "Bond paid with resident funds.", Date.Now, Date.Now, Inmate.PrimaryBankAccountID, "")
@@ -1514,7 +1514,7 @@ Partial Public Class ucInmate
                                     Dim bond As Transaction = Bonds.Find(CLng(gridBonds.Selected.Rows(i).Cells("TransactionID").Value))
                                     If Bonds.Count > 0 Then
                                         Dim bondDetail As TransactionDetail = Bonds.Details.Find(TransactionDetailList.FindEnum.ByTransactionID, bond.TransactionID)
-                                        If bondDetail.BondStatus = TransactionDetail.BondStatuses.Open AndAlso Not bond.IsVoided Then
+                                        If bondDetail.BondStatus = TransactionDetail.BondStatuses.Unpaid AndAlso Not bond.IsVoided Then
                                             If answer = MsgBoxResult.Yes Then
                                                 If gridBonds.Selected.Rows.Count = 1 Then
                                                     cancelDlg.ShowDialog()
@@ -1686,9 +1686,9 @@ Partial Public Class ucInmate
                             Dim bond As Transaction = CType(gridBonds.DataSource, TransactionList).Find(CLng(gridBonds.Selected.Rows(0).Cells("TransactionID").Value))
                             If bond IsNot Nothing AndAlso bond.GetBondOwedAmount > 0 Then
                                 Dim details As New TransactionDetailList
-                                details.DBFind(True, TransactionDetailList.DBFindEnum.ParentTransactionID, bond.TransactionID)
+                                details.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, bond.TransactionID)
                                 ' Only an Open bond can be paid with a stored card.
-                                If details(0).BondStatus = TransactionDetail.BondStatuses.Open Then
+                                If details(0).BondStatus = TransactionDetail.BondStatuses.Unpaid Then
                                     Dim card As New DepositorDetails
                                     card.DOB = _Inmate.Birthday
                                     card.SSN = _Inmate.SocialSecurityID
@@ -1745,7 +1745,7 @@ Partial Public Class ucInmate
                         If Globals.GlobalSettings.UserOptions.CreditCardStoragePropertyGroupID > 0 Then
                             Dim cl As New ContactList
 
-                            cl.DBFind(ContactList.DBFindEnum.AllContactsForEntityOfType, _Inmate.EntityID, Contact.ContactType.Primary)
+                            cl.DBFind(ContactList.DBFindEnum.ByEntityIDAndType, _Inmate.EntityID, Contact.ContactType.Primary)
                             Dim card As New DepositorDetails
                             card.DOB = _Inmate.Birthday
                             card.SSN = _Inmate.SocialSecurityID
@@ -1851,8 +1851,8 @@ Partial Public Class ucInmate
                             If MessageBox.Show("This will void the resident's work release per diem debit card and return the remaining funds to the resident's account.  Do you want to proceed?", "Per Diem Void", MessageBoxButtons.YesNo) = DialogResult.Yes Then
                                 Try
                                     Cursor.Current = Cursors.WaitCursor
-                                    ' Unlike graduation, the per diem list itself is passed here.
-                                    _Inmate.UnloadWorkReleaseCardCaldenex(perDiemProperty)
+                                    ' Unlike graduation, the first card of the per diem list is passed here.
+                                    _Inmate.UnloadWorkReleaseCardCaldenex(perDiemProperty(0))
                                 Finally
                                     Cursor.Current = Cursors.Default
                                 End Try
@@ -1865,7 +1865,7 @@ Partial Public Class ucInmate
                         If _Inmate Is Nothing Then Exit Select
                         Dim scardEnroll As New frmResidentSmartCard
                         scardEnroll.Resident = _Inmate
-                        scardEnroll.Mode = ISmartCard.SmartCardModeEnum.Add
+                        scardEnroll.Mode = ISmartCard.SmartCardModeEnum.Assign
                         scardEnroll.StartPosition = FormStartPosition.CenterParent
                         scardEnroll.ShowDialog(Me)
                         ' A form shown with ShowDialog is not disposed when it closes, so it is
@@ -1924,7 +1924,7 @@ Partial Public Class ucInmate
 
                             ' The debt number is taken from the first selected row's parent
                             ' details only.
-                            trnDetail.DBFind(True, TransactionDetailList.DBFindEnum.ParentTransactionID, gridDebt.Selected.Rows(0).Cells("ParentTransactionID").Value)
+                            trnDetail.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, gridDebt.Selected.Rows(0).Cells("ParentTransactionID").Value)
 
                             While i < gridDebt.Selected.Rows.Count
                                 secondTripDetailArray.DBFind(False, TransactionList.DBFindEnum.TransactionByID, gridDebt.Selected.Rows(i).Cells("TransactionID").Value)
@@ -1938,7 +1938,7 @@ Partial Public Class ucInmate
                                 ' This sums WriteAmount over every child with that debt number for
                                 ' this resident, selected or not; children of 1500 and 2500 give
                                 ' 4000.
-                                tripChildArray.DBFind(True, TransactionList.DBFindEnum.DebtChildrenByDebtNumberAndEntityID, _Inmate.EntityID, trnDetail(0).DebtNumber, 0)
+                                tripChildArray.DBFind(True, TransactionList.DBFindEnum.DebtTransfersByDebtNumberAndEntityID, _Inmate.EntityID, trnDetail(0).DebtNumber, 0)
 
                                 Dim tripAmount As Long = 0
 
@@ -1978,7 +1978,7 @@ Partial Public Class ucInmate
                                 For Each row As UltraGridRow In gridDebt.Selected.Rows
                                     Dim trns As New TransactionList
                                     trns.DBFind(True, TransactionList.DBFindEnum.TransactionByID, row.Cells("TransactionID").Value)
-                                    trns(0).DecertifyTRIPDebt(trns(0), Inmate)
+                                    trns(0).DecertifyTRIPDebt(trns(0), Inmate, New Hashtable)
                                 Next
                             Else
                                 MsgBox("Please select a debt to uncertify.", MsgBoxStyle.Information, "Uncertify Debt")

@@ -73,7 +73,7 @@ Partial Public Class ucInmate
         ' The check runs only when the debt export format is 4. Otherwise this does nothing.
         If Globals.GlobalSettings.UserOptions.DebtExportFormat = 4 Then
             Dim c As Contact = Nothing
-            _Contacts.DBFind(4, _Inmate.EntityID, Contact.ContactType.Resident)
+            _Contacts.DBFind(ContactList.DBFindEnum.ByEntityIDAndType, _Inmate.EntityID, Contact.ContactType.Primary)
             ' When no contact is found, the check receives Nothing for the contact.
             If _Contacts.Count > 0 Then c = _Contacts(0)
             Dim strResponse As String = SDCIO.CheckResidentInformation(_Inmate, c, False)
@@ -153,7 +153,7 @@ Partial Public Class ucInmate
         If chkDebitCardReleases.Checked = True Then DebitCardReleaseReport(Destination, StartDate, EndDate, _Inmate)
         If chkPinHistory.Checked = True Then RunPinHistoryReport(Destination, _Inmate, StartDate, EndDate)
 
-        Dim trip As TripDebtList = Nothing
+        Dim trip As TransactionList = Nothing
         If chkTripDebtReport.Checked = True Then
             RunTripDebtReport(Destination, _Inmate, StartDate, EndDate)
             ' The validation message follows each trip report, so it appears twice when both trip
@@ -244,7 +244,7 @@ Partial Public Class ucInmate
     Private Sub UcTransactionList1_TransactionFixed(Transaction As Transaction) Handles UcTransactionList1.TransactionFixed
         ' An ID transaction changes the resident's record, so the resident is reloaded before the
         ' list and status are refreshed.
-        If Transaction.Type = TransactionType.ID Then
+        If Transaction.Type = libLockdown.Transaction.TransactionType.ID Then
             Dim fel As New FinancialEntityList
             fel.DBFind(True, 2, Me.Inmate.EntityID)
             Me.LoadInmate(fel(0))

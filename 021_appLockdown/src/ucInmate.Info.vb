@@ -143,7 +143,7 @@ Partial Public Class ucInmate
             If Not HasAddress Then Exit Sub
             LoadedContact = New Contact
             LoadedContact.EntityID = _Inmate.EntityID
-            LoadedContact.Type = Contact.ContactType.HOME
+            LoadedContact.Type = Contact.ContactType.Primary
             LoadedContact.FirstName = _Inmate.FirstName
             LoadedContact.LastName = _Inmate.LastName
             LoadedContact.IsActive = True

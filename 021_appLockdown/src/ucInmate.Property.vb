@@ -110,8 +110,8 @@ Partial Public Class ucInmate
     ''' <summary>The first two location lists offer the property locations; cmbLoc2 fills cmbLoc3.</summary>
     Private Sub LoadPropertyLocations()
         Dim LocationList As New libLockdown.LocationList
-        LocationList.DBFind(True, libLockdown.LocationList.DBFindEnum.DBFindByHierarchy, 0)
-        LocationList.ActivateFilter("Type = " & libLockdown.Location.LocationType.letProperty)
+        LocationList.DBFind(True, libLockdown.LocationList.DBFindEnum.All, 0)
+        LocationList.ActivateFilter("Type = " & libLockdown.Location.LocationType.PropertyLocation1)
         cmbLoc1.Items.Clear()
         cmbLoc2.Items.Clear()
         For Each Loc As libLockdown.Location In LocationList

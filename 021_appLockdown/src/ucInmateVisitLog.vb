@@ -133,16 +133,16 @@ Public Class ucInmateVisitLog
             ' inactive users. Users without system setup rights only see users of their default
             ' facility.
             If _ShowAllUsers Then
-                If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CanDoSystemSetup) Then
+                If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.IsManager) Then
                     _UserList.DBFind(UserList.DBFindEnum.AllUsers, 0)
                 Else
-                    _UserList.DBFind(UserList.DBFindEnum.dbfAllUserListForFacility, GlobalSettings.CurrentUser.DefaultFacilityID)
+                    _UserList.DBFind(UserList.DBFindEnum.ByDefaultFacilityID, GlobalSettings.CurrentUser.DefaultFacilityID)
                 End If
             Else
-                If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CanDoSystemSetup) Then
+                If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.IsManager) Then
                     _UserList.DBFind(UserList.DBFindEnum.AllActiveUsers, 0)
                 Else
-                    _UserList.DBFind(UserList.DBFindEnum.dbfUserListForFacility, GlobalSettings.CurrentUser.DefaultFacilityID)
+                    _UserList.DBFind(UserList.DBFindEnum.ActiveByDefaultFacilityID, GlobalSettings.CurrentUser.DefaultFacilityID)
                 End If
             End If
 

@@ -34,22 +34,22 @@ Public Class ucInvoicePrinting
         MyBase.New()
         ' Restrictions are loaded first because DisplayInvoices may call
         ' GetPostWithinInvoiceName, which looks restrictions up in this list.
-        _PostOnlyWithinRestrictions.DBFind(RestrictionList.DBFindEnum.dbfFindByInvoicePrinting, 0)
+        _PostOnlyWithinRestrictions.DBFind(RestrictionList.DBFindEnum.AllPostOnlyItemsWithin, 0)
         InitializeComponent()
 
         _OnsiteCustomer = Globals.GlobalSettings.OnsiteCustomer
         ' _AllFacilities is still False here, so only a missing onsite customer loads every
         ' invoice.
         If _OnsiteCustomer Is Nothing OrElse _AllFacilities Then
-            _Invoices.DBFind(InvoiceList.DBFindEnum.dbfFindAll, 0, True)
+            _Invoices.DBFind(InvoiceList.DBFindEnum.All, 0, True)
         Else
-            _Invoices.DBFind(InvoiceList.DBFindEnum.dbfFindByOnsiteCustomerID, _OnsiteCustomer.EntityID, True)
+            _Invoices.DBFind(InvoiceList.DBFindEnum.AllByCustomerSiteID, _OnsiteCustomer.EntityID, True)
         End If
 
         DisplayInvoices()
         ' Either access flag shows the scope link. It starts at "Current Facility" to match
         ' the list just loaded.
-        If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.AllFacilityReporting) OrElse Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CrossFacilityAccess) Then
+        If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.IsManager) OrElse Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.IsManager) Then
             lblAllFacilities.Visible = True
             lblAllFacilities.Text = "Current Facility"
             _AllFacilities = False
@@ -58,7 +58,7 @@ Public Class ucInvoicePrinting
         End If
 
         Dim objFacilities As New FacilityList
-        objFacilities.DBFind(FacilityList.DBFindEnum.dbfFindByOrder, 0)
+        objFacilities.DBFind(FacilityList.DBFindEnum.All, 0)
         ' With one facility or none, the scope link is hidden even for users who hold the
         ' flags.
         If objFacilities.Count <= 1 Then
@@ -180,7 +180,7 @@ Public Class ucInvoicePrinting
         ' selected or the invoice is not in _Invoices, and objInvoice then stays Nothing.
         LoadInvoiceData(InvoiceID, objInvoice, objResidents, objInvoices, objInvoiceDetails, CType(intSort, SortOrder))
 
-        objProducts.DBFind(True, ProductList.DBFindEnum.dbfFindAll, 0)
+        objProducts.DBFind(True, ProductList.DBFindEnum.All, 0)
 
         If chkResidentList.Checked Then RunResidentListReport(Destination, objResidents, objInvoice, objInvoiceDetails)
 
@@ -190,10 +190,10 @@ Public Class ucInvoicePrinting
             ' One lookup for a single invoice. In period mode there is one lookup per invoice
             ' in the range.
             If Not objInvoice Is Nothing Then
-                objCustomerResidents.DBFind(True, FinancialEntityList.DBFindEnum.dbfFindByInvoiceID, InvoiceID)
+                objCustomerResidents.DBFind(True, FinancialEntityList.DBFindEnum.WithOrdersOnInvoice, InvoiceID)
             Else
                 For Each objPeriodInvoice In objInvoices
-                    objCustomerResidents.DBFind(False, FinancialEntityList.DBFindEnum.dbfFindByInvoiceID, objPeriodInvoice.InvoiceID)
+                    objCustomerResidents.DBFind(False, FinancialEntityList.DBFindEnum.WithOrdersOnInvoice, objPeriodInvoice.InvoiceID)
                 Next
             End If
 
@@ -227,10 +227,10 @@ Public Class ucInvoicePrinting
             Dim rptResHousing As New rptINVResidentHousing
             Dim objCustomerResidents As New FinancialEntityList
             If Not objInvoice Is Nothing Then
-                objCustomerResidents.DBFind(True, FinancialEntityList.DBFindEnum.dbfFindByInvoiceID, InvoiceID)
+                objCustomerResidents.DBFind(True, FinancialEntityList.DBFindEnum.WithOrdersOnInvoice, InvoiceID)
             Else
                 For Each objPeriodInvoice In objInvoices
-                    objCustomerResidents.DBFind(False, FinancialEntityList.DBFindEnum.dbfFindByInvoiceID, objPeriodInvoice.InvoiceID)
+                    objCustomerResidents.DBFind(False, FinancialEntityList.DBFindEnum.WithOrdersOnInvoice, objPeriodInvoice.InvoiceID)
                 Next
             End If
 
@@ -309,7 +309,7 @@ Public Class ucInvoicePrinting
             ' The product report gets its own freshly loaded product list, separate from
             ' objProducts used by the details report.
             Dim objProducts2 As New ProductList
-            objProducts2.DBFind(True, ProductList.DBFindEnum.dbfFindAll, 0)
+            objProducts2.DBFind(True, ProductList.DBFindEnum.All, 0)
             Dim rptProds As New rptINVProducts
             rptProds.Products = objProducts2
             rptProds.InvoiceDetails = objInvoiceDetails
@@ -342,7 +342,7 @@ Public Class ucInvoicePrinting
             End If
             ' This lookup runs in both modes, but its result is used only with one invoice.
             ' The period branch prints every invoice in objInvoices.
-            objInvoices2.DBFind(InvoiceList.DBFindEnum.dbfFindByID, InvoiceID, True)
+            objInvoices2.DBFind(InvoiceList.DBFindEnum.ByInvoiceID, InvoiceID, True)
 
             If Not (objInvoice Is Nothing) Then
                 rptInv.Invoices = objInvoices2
@@ -408,7 +408,7 @@ Public Class ucInvoicePrinting
                         ' Format 8 reloads this invoice's details from the database ordered by
                         ' entity ID, replacing the narrowed copy.
                         If Globals.GlobalSettings.UserOptions.INVResidentReceiptFormat = 8 Then
-                            objInvoiceDetails2.DBFind(True, InvoiceDetailList.DBFindEnum.dbfFindOrderByEntityID, objInvoice.InvoiceID)
+                            objInvoiceDetails2.DBFind(True, InvoiceDetailList.DBFindEnum.ByInvoiceID, objInvoice.InvoiceID)
                         End If
 
                         For intCopies As Integer = 1 To intPrints
@@ -434,7 +434,7 @@ Public Class ucInvoicePrinting
             If Not Me.lblPeriodReporting.Visible Then
                 ' Period mode refetches every invoice in the range with dbfFindAll. The
                 ' onsite-customer scope used in LoadInvoiceData is not applied here.
-                objInvoices.DBFind(InvoiceList.DBFindEnum.dbfFindAll, 0, _StartDate, _EndDate, True)
+                objInvoices.DBFind(InvoiceList.DBFindEnum.All, 0, _StartDate, _EndDate, True)
             Else
                 ' Single-invoice mode empties the list, so the block ends at the "period
                 ' invoices" message.
@@ -500,16 +500,16 @@ Public Class ucInvoicePrinting
             oInvoice = _Invoices.Find(InvoiceID)
             If oInvoice Is Nothing Then Exit Sub
 
-            oInvoiceDetails.DBFind(True, InvoiceDetailList.DBFindEnum.dbfFindByInvoiceID, InvoiceID)
-            oResidents.DBFind(True, FinancialEntityList.DBFindEnum.dbfFindByInvoiceID, InvoiceID)
+            oInvoiceDetails.DBFind(True, InvoiceDetailList.DBFindEnum.ByInvoiceID, InvoiceID)
+            oResidents.DBFind(True, FinancialEntityList.DBFindEnum.WithOrdersOnInvoice, InvoiceID)
         Else
             If _OnsiteCustomer Is Nothing OrElse _AllFacilities Then
-                oInvoices.DBFind(InvoiceList.DBFindEnum.dbfFindAll, 0, _StartDate, _EndDate, True)
+                oInvoices.DBFind(InvoiceList.DBFindEnum.All, 0, _StartDate, _EndDate, True)
             Else
-                oInvoices.DBFind(InvoiceList.DBFindEnum.dbfFindByOnsiteCustomerID, _OnsiteCustomer.EntityID, _StartDate, _EndDate, True)
+                oInvoices.DBFind(InvoiceList.DBFindEnum.AllByCustomerSiteID, _OnsiteCustomer.EntityID, _StartDate, _EndDate, True)
             End If
-            oInvoiceDetails.DBFind(False, InvoiceDetailList.DBFindEnum.dbfFindByInvoiceIDList, oInvoices.BuildInvoiceIDList)
-            oResidents.DBFind(False, FinancialEntityList.DBFindEnum.dbfFindByInvoiceIDList, oInvoices.BuildInvoiceIDList)
+            oInvoiceDetails.DBFind(False, InvoiceDetailList.DBFindEnum.ByInvoiceIDList, oInvoices.BuildInvoiceIDList)
+            oResidents.DBFind(False, FinancialEntityList.DBFindEnum.WithOrdersOnInvoiceList, oInvoices.BuildInvoiceIDList)
         End If
 
         If Sort = SortOrder.ByID Then
@@ -588,18 +588,18 @@ Public Class ucInvoicePrinting
         Else
             If objInvoice Is Nothing Then Exit Sub
             Dim tlTransactions As New TransactionList
-            tlTransactions.DBFind(True, TransactionList.DBFindEnum.dbfFindByInvoiceID, objInvoice.InvoiceID)
+            tlTransactions.DBFind(True, TransactionList.DBFindEnum.InvoiceTransByInvoiceID, objInvoice.InvoiceID)
             ' Only Cyrelor reads tlTransactions(0), so it needs at least one transaction.
             ' Orders from FirstCyrelorZipTransID on are queued as an EZSubmit row rather than
             ' exported here.
             If Globals.GlobalSettings.UserOptions.DefaultExportFormat = TFOrderIO.OrderFormatEnum.Cyrelor AndAlso
                  Not tlTransactions(0).TransactionID < Globals.GlobalSettings.UserOptions.FirstCyrelorZipTransID Then
                 Dim objFIList As New FinancialInterfaceList
-                objFIList.DBFind(True, FinancialInterfaceList.DBFindEnum.dbfFindByTransID, tlTransactions.Item(0).TransactionID)
+                objFIList.DBFind(True, FinancialInterfaceList.DBFindEnum.ByTransactionID, tlTransactions.Item(0).TransactionID)
                 ' No second row is queued for a transaction that already has one.
                 If objFIList.Count <= 0 Then
                     Dim objFI As New FinancialInterface
-                    objFI.Type = FinancialInterface.FinancialInterfaceTypes.EZSubmit
+                    objFI.Type = FinancialInterface.FinancialInterfaceTypes.CyrelorCommissaryExport
                     objFI.TransactionID = CInt(tlTransactions.Item(0).TransactionID)
                     objFI.DBNew(Nothing)
                 End If
@@ -1052,9 +1052,9 @@ Public Class ucInvoicePrinting
         End If
 
         If _OnsiteCustomer Is Nothing OrElse _AllFacilities Then
-            _Invoices.DBFind(InvoiceList.DBFindEnum.dbfFindAll, 0, True)
+            _Invoices.DBFind(InvoiceList.DBFindEnum.All, 0, True)
         Else
-            _Invoices.DBFind(InvoiceList.DBFindEnum.dbfFindByOnsiteCustomerID, _OnsiteCustomer.EntityID, True)
+            _Invoices.DBFind(InvoiceList.DBFindEnum.AllByCustomerSiteID, _OnsiteCustomer.EntityID, True)
         End If
 
         DisplayInvoices()

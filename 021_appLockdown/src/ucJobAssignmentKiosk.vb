@@ -103,7 +103,7 @@ Public Class ucJobAssignmentKiosk
     ''' </summary>
     Private Sub LoadGrid()
         'Load the data for the user's station
-        _Assignments.DBFind(True, JobAssignmentsList.DBFindEnum.FindByStationAndDateCreated, GlobalSettings.Station.StationID, _
+        _Assignments.DBFind(True, JobAssignmentsList.DBFindEnum.ByStationID, GlobalSettings.Station.StationID, _
                             GlobalSettings.CurrentFacility.FacilityID, DateToday, MaxDayDate(DateToday))
 
         'Clear out the keeper list of processed entities because the grid is being cleared out 
@@ -484,15 +484,15 @@ Public Class ucJobAssignmentKiosk
 
             Select Case GlobalSettings.UserOptions.JobAssignmentBarcodePaymentMode("")
 
-                Case JobPayGrade.PayTypes.Hourly, JobPayGrade.PayTypes.MinimumWage
+                Case JobPayGrade.PayTypes.DaysWorked, JobPayGrade.PayTypes.DaysAssigned
                     'For hourly payments the value is the number of days, so set the unpaid days worked accordingly
                     Assignment.UnpaidDaysWorked = GlobalSettings.UserOptions.JobAssignmentBarcodePaymentLength("")
 
-                Case JobPayGrade.PayTypes.BaseLocal, JobPayGrade.PayTypes.BaseState
+                Case JobPayGrade.PayTypes.HoursWorked, JobPayGrade.PayTypes.HoursWorked
                     'For base payments, the value is a decimal monies number, so use unpaid hours worked.
                     Assignment.UnpaidHoursWorked = GlobalSettings.UserOptions.JobAssignmentBarcodePaymentLength("")
 
-                Case JobPayGrade.PayTypes.PercentFull, JobPayGrade.PayTypes.PercentBase
+                Case JobPayGrade.PayTypes.MonthsAssigned, JobPayGrade.PayTypes.MonthsOverrideable
                     'For percentage payments, the value will be the percent so deduct a month of work for the oldest
                     'day worked.  Do this by multiplying 30 times the number of months option to set the number of days worked.
                     Assignment.UnpaidDaysWorked = 30 * GlobalSettings.UserOptions.JobAssignmentBarcodePaymentLength("")

@@ -1098,7 +1098,7 @@ Partial Class ucKioskOrders
         Inmate1.DOCNumber = ""
         Inmate1.DriversLicense = ""
         Inmate1.EMType = ""
-        Inmate1.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.System
+        Inmate1.EntityGroup = libLockdown.FinancialEntity.EntityGroupEnum.Unspecified
         Inmate1.EthnicCode = libLockdown.FinancialEntity.EthnicGroupEnum.Unspecified
         Inmate1.EthnicCodeInt = 0
         Inmate1.FederalID = ""

@@ -150,7 +150,7 @@ Public Class ucKioskOrders
 
             ' A refused quantity beeps and shows the response message in the status control. The
             ' grid and totals are still refreshed.
-            If resSetQuantity.Type = libLockdown.SetQuantityResponse.SetQuantityResponseType.Ok Then
+            If resSetQuantity.Type = libLockdown.SetQuantityResponse.SetQuantityResponseType.NotLimited Then
                 UcInmateStatus1.ClearError()
             Else
                 Beep()
@@ -208,7 +208,7 @@ Public Class ucKioskOrders
                 End If
             Next
 
-            ProductList1.DBFind(True, libLockdown.ProductList.DBFindEnum.SiteProducts, 0)
+            ProductList1.DBFind(True, libLockdown.ProductList.DBFindEnum.All, 0)
 
             ' Product buttons are ordered by group, then by short description.
             ProductList1.ActivateFilter("", "GroupID ASC, ShortDescription ASC", DataViewRowState.CurrentRows)
@@ -241,7 +241,7 @@ Public Class ucKioskOrders
         ' A fresh list replaces any earlier one, so reopening the screen reloads saved preorders
         ' from the database.
         _PreorderList = New libLockdown.PreorderList
-        _PreorderList.DBFind(True, libLockdown.PreorderList.DBFindEnum.ByAccountID, _Resident.EntityID)
+        _PreorderList.DBFind(True, libLockdown.PreorderList.DBFindEnum.EntityUnposted, _Resident.EntityID)
 
         LoadPreOrderGrid()
         UcInmateStatus1.DisplayLocation = True

@@ -372,7 +372,7 @@ Public Class ucKioskPickInmate
                 End If
             End If
         Catch ex As Exception
-            EventLogEntry(Me.GetType, "KioskPickInmate Enter: " + ex.Message, EventLogType.Anomaly)
+            EventLogEntry(Me.GetType, "KioskPickInmate Enter: " + ex.Message, EventLogType.Warning)
             MessageBox.Show("There was a problem processing. Please try again.")
             ResetForm()
         End Try

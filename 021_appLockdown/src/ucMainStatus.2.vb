@@ -83,7 +83,7 @@ Partial Public Class ucMainStatus
 
             ' Without the Cashdrawers flag, every drawer label and link is hidden on each tick,
             ' whatever the balances are.
-            If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.Cashdrawers) Then
+            If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CashDrawerEdit) Then
                 'make sure the cash drawer is accounted for
 
                 'Cash drawer checks
@@ -178,7 +178,7 @@ Partial Public Class ucMainStatus
 
             ' The alert shows with either flag. Without both flags the alert label is left as it
             ' was.
-            If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.Cashdrawers) OrElse Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CashdrawerAlerts) Then
+            If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CashDrawerEdit) OrElse Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.MoneyCount) Then
                 lblCashDrawerAlert.Text = CashDrawerList.GetAlertLabelText
                 If lblCashDrawerAlert.Text <> "" Then
                     lblCashDrawerAlert.Visible = True
@@ -196,7 +196,7 @@ Partial Public Class ucMainStatus
             ' SqlException included. The outer handler only sees errors from the cash drawer and
             ' alert checks.
             Try
-                If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.SalesLockdown) OrElse Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.SalesFullAccess) Then
+                If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.OnsiteOrderPost) OrElse Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CustomerOrders) Then
                     If Globals.GlobalSettings.UserOptions.HandheldEnable("") Then
                         If Globals.GlobalSettings.UserOptions.HandheldUnpostedCountStatus("") Then
                             lblCloseInvoices.Visible = True
@@ -209,7 +209,7 @@ Partial Public Class ucMainStatus
                         End If
                     End If
 
-                    If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.SalesLockdown) OrElse Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.SalesFullAccess) Then
+                    If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.OnsiteOrderPost) OrElse Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CustomerOrders) Then
                         If Globals.GlobalSettings.UserOptions.OpenUnfinalizedInvoiceStatus("") Then
                             lblCloseInvoices.Visible = True
                             linkCloseInvoices.Visible = True
@@ -267,7 +267,7 @@ Partial Public Class ucMainStatus
         ' In the designer the timers are switched off, so ticks never reach Globals while the
         ' control is being edited.
         If Not Me.DesignMode Then
-            If Not Globals.GlobalSettings.CurrentUser.IsPersonalAllowed(User.UserAccessFlag.PersonalRemoval) Then
+            If Not Globals.GlobalSettings.CurrentUser.IsPersonalAllowed(User.UserAccessFlag.BondoutRemoval) Then
                 lblRemoveFromList.Visible = False
             End If
 
@@ -322,11 +322,11 @@ Partial Public Class ucMainStatus
                 ' keeps the file open for as long as the image exists.
                 If Globals.GlobalSettings.StationConfig.AllowSharedFolders AndAlso IO.File.Exists(Globals.GlobalSettings.UserOptions.MainStatusImage("")) Then
                     picBackground.Image = System.Drawing.Image.FromFile(Globals.GlobalSettings.UserOptions.MainStatusImage(""))
-                ElseIf Not Globals.GlobalSettings.StationConfig.AllowSharedFolders AndAlso SharedDocument.Exists(SharedDocument.GenericTemplateFileNames.MainStatusImage, SharedDocument.FileTypes.Other, Globals.GlobalSettings.UserOptions.MainStatusImagePriority()) Then
+                ElseIf Not Globals.GlobalSettings.StationConfig.AllowSharedFolders AndAlso SharedDocument.Exists(SharedDocument.GenericTemplateFileNames.MainStatusImage, SharedDocument.FileTypes.GenericTemplate, Globals.GlobalSettings.UserOptions.MainStatusImagePriority()) Then
                     ' Without shared folders, the image comes from the shared document store by
                     ' name, type and priority. Image.FromStream needs the stream to stay open for
                     ' the life of the image.
-                    tmp = System.Drawing.Image.FromStream(SharedDocument.GetDataByNameAndTypeAndPriority(SharedDocument.GenericTemplateFileNames.MainStatusImage, SharedDocument.FileTypes.Other, Globals.GlobalSettings.UserOptions.MainStatusImagePriority()))
+                    tmp = System.Drawing.Image.FromStream(SharedDocument.GetDataByNameAndTypeAndPriority(SharedDocument.GenericTemplateFileNames.MainStatusImage, SharedDocument.FileTypes.GenericTemplate, Globals.GlobalSettings.UserOptions.MainStatusImagePriority()))
                     picBackground.Image = tmp
                 Else
                     ' The error is shown when the chosen source has no image. Both this branch and

@@ -129,7 +129,7 @@ Partial Public Class ucMainStatus
         Dim oFinancialEntityList = New FinancialEntityList
         ' The stored notification text is passed to the find unchanged, apart from being wrapped
         ' in parentheses. If it is empty, the find gets "()".
-        oFinancialEntityList.DBFind(True, FinancialEntityList.DBFindEnum.DBFind_LANDAVELReleaseFailureResidentList, "(" & Globals.GlobalSettings.UserOptions.LANDAVELReleaseResidentErrorNotification() & ")")
+        oFinancialEntityList.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, "(" & Globals.GlobalSettings.UserOptions.LANDAVELReleaseResidentErrorNotification() & ")")
 
         Dim builder As New StringBuilder
         builder.Append("The following inmates had a failure during their release:")

@@ -162,7 +162,7 @@ Partial Public Class ucMainStatus
         End If
         lblBondOuts.Visible = cmbBondOuts.Items.Count > 0
         cmbBondOuts.Visible = cmbBondOuts.Items.Count > 0
-        lblRemoveFromList.Visible = cmbBondOuts.Items.Count > 0 AndAlso Globals.GlobalSettings.CurrentUser.IsPersonalAllowed(User.UserAccessFlag.PersonalRemoval)
+        lblRemoveFromList.Visible = cmbBondOuts.Items.Count > 0 AndAlso Globals.GlobalSettings.CurrentUser.IsPersonalAllowed(User.UserAccessFlag.BondoutRemoval)
     End Sub
 
     ''' <summary>

@@ -389,9 +389,9 @@ Public Class ucMenuPrint
                 ' With no restriction chosen, or none found, every resident by package is printed
                 ' instead of a filtered set.
                 If lstRestrict.Count > 0 Then
-                    lstCustomers.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.dbfindResidentsByPackage, FinancialEntity.EntityGroupEnum.Customer, 0, 0, lstRestrict, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
+                    lstCustomers.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Customer, 0, 0, lstRestrict, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
                 Else
-                    lstCustomers.DBFind(True, FinancialEntityList.DBFindEnum.dbfindResidentsByPackage, FinancialEntity.EntityGroupEnum.Customer)
+                    lstCustomers.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Customer)
                 End If
                 ' Residents are printed in location order, one level after another.
                 lstCustomers.ActivateFilter("", "Location1 ASC, Location2 ASC, Location3 ASC, Location4 ASC", DataViewRowState.CurrentRows)

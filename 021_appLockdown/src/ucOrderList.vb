@@ -72,7 +72,7 @@ Public Class ucOrderList
 
         Else
             Dim VendingMachines As New VendingMachineList
-            VendingMachines.DBFind(True, VendingMachineList.DBFindEnum.POSPort, "")
+            VendingMachines.DBFind(True, VendingMachineList.DBFindEnum.AllActive, "")
             ' With no vending machines found, the Vend column (position 4 in the Orders group) is
             ' hidden.
             If VendingMachines IsNot Nothing AndAlso VendingMachines.Count > 0 Then
@@ -98,8 +98,8 @@ Public Class ucOrderList
             Dim Invoice As Invoice
 
             Invoice = Invoices.Find(gridTransactions.Selected.Rows(0).Cells("InvoiceID").Value)
-            InvoiceDetails.DBFind(True, InvoiceDetailList.DBFindEnum.ByInvoice, Invoice.InvoiceID)
-            FEList.DBFind(True, FinancialEntityList.DBFindEnum.FindResident, _DisplayEntity.EntityID)
+            InvoiceDetails.DBFind(True, InvoiceDetailList.DBFindEnum.ByInvoiceID, Invoice.InvoiceID)
+            FEList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _DisplayEntity.EntityID)
             ' Formats other than 1, 2, 3, 5, 6 and 8 produce no receipt.
             Select Case GlobalSettings.UserOptions.INVResidentReceiptFormat
                 Case 1, 2

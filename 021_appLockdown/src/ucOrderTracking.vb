@@ -27,7 +27,7 @@ Public Class ucOrderTracking
                 If ReceiptNumber.Length = 0 Then
                     Return
                 End If
-                _CustomerEntities.DBFind(True, CustomerEntityList.DBFindEnum.DisplayID, ReceiptNumber)
+                _CustomerEntities.DBFind(True, CustomerEntityList.DBFindEnum.ByTransactionID, ReceiptNumber)
                 If _CustomerEntities.Count > 0 AndAlso Not _CustomerEntities(0).IsVerified Then
                     _CustomerEntity = _CustomerEntities(0)
                     _CustomerEntity.PickerID = _User.UserID

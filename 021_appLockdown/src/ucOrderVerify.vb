@@ -305,7 +305,7 @@ Public Class ucOrderVerify
         gridOrder.Rows.Band.Columns("Is Verified").SortIndicator = UltraWinGrid.SortIndicator.Ascending
 
         ' Only VIP users see the customer's name and location.
-        If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.VIP) Then
+        If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CustomerOrders) Then
             lblCustomerEntity.Visible = False
         End If
 
@@ -325,8 +325,8 @@ Public Class ucOrderVerify
     End Sub
 
     Private Sub LoadProducts()
-        _Products.DBFind(True, ProductList.DBFindEnum.AccountProducts, 0)
-        _ProductUPCs.DBFind(ProductUPCList.DBFindEnum.AccountUPCs, 0)
+        _Products.DBFind(True, ProductList.DBFindEnum.All, 0)
+        _ProductUPCs.DBFind(ProductUPCList.DBFindEnum.All, 0)
         _InventoryProducts.DBFind(True, InventoryProductList.DBFindEnum.ByInventoryID, _Inventory.EntityID)
 
     End Sub
@@ -344,7 +344,7 @@ Public Class ucOrderVerify
             If pr Is Nothing Then
                 ' The product cache is reloaded once on a miss. If the product is still missing,
                 ' the screen is closed.
-                _Products.DBFind(True, ProductList.DBFindEnum.AccountProducts, 0)
+                _Products.DBFind(True, ProductList.DBFindEnum.All, 0)
                 pr = _Products.Find(ProductList.FindEnum.ByProductID, e.Row.Cells("ProductID").Value)
 
                 If pr Is Nothing Then

@@ -111,7 +111,7 @@ Public Class ucOrderCredit
 
             Me.InvoiceDetails = New libLockdown.InvoiceDetailList
             Me.InvoiceDetails.InvoiceID = lo
-            Me.InvoiceDetails.DBFind(True, libLockdown.InvoiceDetailList.DBFindEnum.InvoiceIDNonBableItemsOnly, Me._Resident.EntityID)
+            Me.InvoiceDetails.DBFind(True, libLockdown.InvoiceDetailList.DBFindEnum.ByOrderingEntity, Me._Resident.EntityID)
             Me.lblPriorCredit.Text = MoneyFormat(Me.InvoiceDetails.CreditTotal)
             Me.txtComment.Text = ""
             If Me.InvoiceDetails.Count > 0 Then
@@ -155,8 +155,8 @@ Public Class ucOrderCredit
 
 
         Me.cmbInvoices.Items.Clear()
-        FEL.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityByGroupOrdered, 0)
-        Me._Invoices.DBFind(libLockdown.InvoiceList.DBFindEnum.Entity, Me._Resident.EntityID, True)
+        FEL.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.All, 0)
+        Me._Invoices.DBFind(libLockdown.InvoiceList.DBFindEnum.OrdersandCreditsWithEntity, Me._Resident.EntityID, True)
         ' Credit invoices are excluded, and only sales through the default, indigent or listed
         ' entities are kept. Sorting newest first makes index 0 the most recent order.
         Me._Invoices.ActivateFilter(String.Format("IsCredit = 0 AND (SaleEntityID = {0} OR SaleEntityID = {1} OR SaleEntityID IN {2})", _salesid, _indigentsalesid, FEL.BuildEntityIDListString), "DateFinalized DESC, InvoiceID DESC", DataViewRowState.CurrentRows)
@@ -560,10 +560,10 @@ Public Class ucOrderCredit
         If Me._Invoice.IsOnsite Then
 
             'show onsite credit reasons
-            crl.DBFind(True, CreditReasonList.DBFindEnum.DisplayOnsiteCreditReasons, 1)
+            crl.DBFind(True, CreditReasonList.DBFindEnum.LocalActiveNormalCreditReasons, 1)
         Else
             'show online credit reasons
-            crl.DBFind(True, CreditReasonList.DBFindEnum.DisplayWebCreditReasons, 1)
+            crl.DBFind(True, CreditReasonList.DBFindEnum.ImportedActiveNormalCreditReasons, 1)
         End If
 
         If crl.Count > 0 Then
@@ -577,10 +577,10 @@ Public Class ucOrderCredit
 
         If Me._Invoice.IsOnsite Then
             'show onsite credit reasons
-            crl.DBFind(True, CreditReasonList.DBFindEnum.DisplayCRDescriptionOnsite, 1)
+            crl.DBFind(True, CreditReasonList.DBFindEnum.LocalActiveNormalCreditReasons, 1)
         Else
             'show online credit reasons
-            crl.DBFind(True, CreditReasonList.DBFindEnum.DisplayCRDescriptionWeb, 1)
+            crl.DBFind(True, CreditReasonList.DBFindEnum.ImportedActiveNormalCreditReasons, 1)
         End If
 
         ' The dropdown is sorted by description.
@@ -634,7 +634,7 @@ Public Class ucOrderCredit
         If Me._Invoice.IsOnsite Then
             'check this customer in cdl
             Dim cdl As New CustomerDetailList
-            cdl.DBFind(CustomerDetailList.DBFindEnum.Keyed, GlobalSettings.UserOptions.OnsiteCustomerID(""))
+            cdl.DBFind(CustomerDetailList.DBFindEnum.ByEntityID, GlobalSettings.UserOptions.OnsiteCustomerID(""))
             If cdl.Count > 0 Then
                 scheckid = cdl.Item(0).DefaultNormalCreditReason
             Else
@@ -652,7 +652,7 @@ Public Class ucOrderCredit
         End If
 
         crl = New CreditReasonList
-        crl.DBFind(True, CreditReasonList.DBFindEnum.CRsByGUID, scheckid)
+        crl.DBFind(True, CreditReasonList.DBFindEnum.AllCurrentByGuid, scheckid)
         If crl.Count > 0 Then
             crid = crl.Item(0).CreditReasonID
         Else

@@ -54,7 +54,7 @@ Public Class ucOrders
             Dim Inv As Invoice
             ' Orders are listed newest first, so item 0, which is selected by default, is the most
             ' recent order.
-            _Invoices.DBFind(InvoiceList.DBFindEnum.dbfPreviousOrdersResident, _Resident.EntityID)
+            _Invoices.DBFind(InvoiceList.DBFindEnum.OrdersWithEntity, _Resident.EntityID)
             _Invoices.ActivateFilter("", "DateFinalized DESC", DataViewRowState.CurrentRows)
             For Each Inv In _Invoices
                 Dim vueI As New Infragistics.Win.ValueListItem
@@ -162,9 +162,9 @@ Public Class ucOrders
 
         _AmountLimits.DBFind(RestrictionLimitList.DBFindEnum.ByRestrictionID, _AmountRestriction.RestrictionID)
         Dim Member As RestrictionLimit
-        Member = _AmountLimits.Find(RestrictionLimitList.FindEnum.dbfByLimitType, RestrictionLimit.RestrictionLimitType.rlTypeAmount)
+        Member = _AmountLimits.Find(RestrictionLimitList.FindEnum.ByType, RestrictionLimit.RestrictionLimitType.TotalAllProducts)
         ' Restricted purchases are read from the start of the amount limit's period up to now.
-        _RestrictionDetails.DBFind(True, InvoiceDetailList.DBFindEnum.dbfByRestrictionSinceDateResidentID, _Resident.EntityID, 0, _AmountRestriction.PeriodDate(Member.Period), Date.Now)
+        _RestrictionDetails.DBFind(True, InvoiceDetailList.DBFindEnum.ByOrderingEntity, _Resident.EntityID, 0, _AmountRestriction.PeriodDate(Member.Period), Date.Now)
 
         ' The final argument receives the limited total for the period.
         _RestrictionDetails.GetLimitedTotals("", 0, _AmountRestriction, _AmountLimits, 0, 0, 0, 0, 0, 0, _LimitedTotal)
@@ -192,7 +192,7 @@ Public Class ucOrders
 
     Private Function LoadResidentInfo()
         _PreorderList = New PreorderList
-        _PreorderList.DBFind(True, PreorderList.DBFindEnum.dbfByResidentID, _Resident.EntityID)
+        _PreorderList.DBFind(True, PreorderList.DBFindEnum.EntityUnposted, _Resident.EntityID)
         LoadPreOrderGrid()
 
         UcInmateStatus1.DisplayLocation = True
@@ -331,7 +331,7 @@ Public Class ucOrders
                                            _Resident, _SaleEntity, Code, CInt(nmQty.Text), PreorderedProdID, 0, AddToExisting, _
                                            _ResidentPrices, _CustomerSite, True, _InventoryProducts)
         LoadPreOrderGrid()
-        If Result.Type = SetQuantityResponse.SetQuantityResponseType.csSuccess Then
+        If Result.Type = SetQuantityResponse.SetQuantityResponseType.NotLimited Then
             UcInmateStatus1.ClearError()
 
             Dim uRow As Infragistics.Win.UltraWinGrid.UltraGridRow
@@ -587,7 +587,7 @@ Public Class ucOrders
         End If
 
         _InvDetails.InvoiceID = OrigInvoiceID
-        _InvDetails.DBFind(True, InvoiceDetailList.DBFindEnum.dbfByResidentID, _Resident.EntityID)
+        _InvDetails.DBFind(True, InvoiceDetailList.DBFindEnum.ByOrderingEntity, _Resident.EntityID)
 
     End Sub
 

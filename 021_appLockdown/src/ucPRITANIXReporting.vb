@@ -132,7 +132,7 @@ Public Class ucPRITANIXReporting
         Dim loEntities2 As FinancialEntityList
         Dim loTrans5 As TransactionList
         Dim sFilter As String
-        Dim loCommAdj As rptCommissaryAdjustments
+        Dim loCommAdj As rptTransactions
         Dim loTrans6 As TransactionList
         Dim loTrans7 As TransactionList
         Dim lTrans As Transaction
@@ -366,7 +366,7 @@ Public Class ucPRITANIXReporting
             ' * Commissary Adjustments
             ' *********************************************************************************************
             If Me.chkCommissaryAdjustments.Checked Then
-                loCommAdj = New rptCommissaryAdjustments
+                loCommAdj = New rptTransactions
                 loTrans6 = New TransactionList
                 loTrans7 = New TransactionList
                 loTrans7.Clear()

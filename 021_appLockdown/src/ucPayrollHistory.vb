@@ -26,8 +26,8 @@ Public Class ucPayrollHistory
     End Sub
 
     Public Sub Start()
-        If libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.aclCashDrawer) And _
-            libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.aclPayroll) Then
+        If libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.CashDrawerEdit) And _
+            libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.PayrollPay) Then
             cmdVoid.Enabled = True
         Else
             cmdVoid.Enabled = False
@@ -44,13 +44,13 @@ Public Class ucPayrollHistory
         Dim _TransactionTemp As String
 
         'Load all drawer transactions
-        Transactions.DBFind(True, libLockdown.TransactionList.DBFindEnum.DBFind_Home_Payroll_List_CD, 0)
+        Transactions.DBFind(True, libLockdown.TransactionList.DBFindEnum.Payrolls, 0)
 
         'Load all matching transaction details
         _TransactionTemp = Transactions.BuildTransactionIDList
         ' Details are fetched only for the transaction IDs just loaded, so this must follow the
         ' Transactions load.
-        _TransactionDetails.DBFind(True, libLockdown.TransactionDetailList.DBFindEnum.DBFind_Payroll_Start_Dates, _TransactionTemp)
+        _TransactionDetails.DBFind(True, libLockdown.TransactionDetailList.DBFindEnum.ByTransactionIDList, _TransactionTemp)
     End Sub
 
     Private Sub BindGrids()
@@ -151,7 +151,7 @@ Public Class ucPayrollHistory
         Dim vli As Infragistics.Win.ValueListItem
         Dim i As Long
 
-        _BankAccounts.DBFind(libLockdown.BankAccountList.DBFindEnum.DBFind_IsPayroll, "0")
+        _BankAccounts.DBFind(libLockdown.BankAccountList.DBFindEnum.All, "0")
 
         cmbBankAccount.Items.Clear()
 

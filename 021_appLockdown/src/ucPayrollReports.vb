@@ -76,7 +76,7 @@ Public Class ucPayrollReports
                 ' oJobs, so the oJobs copy has to come first.
                 _PayGrades.CopyInto(oPayGrades.BaseDataset, "GradeLevel IN " & GetPayGradeFilter & " AND JobID IN " & oJobs.BuildJobIDListString, DataViewRowState.CurrentRows)
 
-                taAssignments.DBFind(True, JobAssignmentsList.DBFindEnum.FindActiveFromJobLocation1AndJobIDList, cmbLocation1.SelectedItem.DataValue, GetJobFilter, CurrentFacility.FacilityID, dtFrom, dtTo)
+                taAssignments.DBFind(True, JobAssignmentsList.DBFindEnum.ByFacilityIDAndLocation1WithJobFilter, cmbLocation1.SelectedItem.DataValue, GetJobFilter, GlobalSettings.CurrentFacility.FacilityID, dtFrom, dtTo)
                 ' The assignments found for the location, jobs and dates are narrowed to the
                 ' chosen pay grade IDs.
                 taAssignments.CopyInto(assignments.BaseDataset, "JobPayGradeID IN " & oPayGrades.BuildPaygradeIDListString, "", DataViewRowState.CurrentRows)
@@ -109,7 +109,7 @@ Public Class ucPayrollReports
 
                     Dim sTotalFilter As String                          'String for assembling the total filter on assignments
 
-                    oJobsByID.DBFind(True, ResidentWorkerJobList.DBFindEnum.DBFindActiveByJobIDList, assignments.BuildJobIDListString, 0)
+                    oJobsByID.DBFind(True, ResidentWorkerJobList.DBFindEnum.ByJobIDList, assignments.BuildJobIDListString, 0)
                     ' The sorted copy makes the loop visit jobs by name.
                     oJobsByID.CopyInto(oJobsSorted.BaseDataset, "", "Name ASC", DataViewRowState.CurrentRows) 'We need to order the jobs, so they print in that order
 
@@ -122,7 +122,7 @@ Public Class ucPayrollReports
                     End If
 
                     'Order the entities by name
-                    oEntitiesByID.DBFind(True, FinancialEntityList.DBFindEnum.FindFromAssignmentsList, assignments.BuildEntityIDListString)
+                    oEntitiesByID.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, assignments.BuildEntityIDListString)
                     oEntitiesByID.CopyInto(oEntitiesSorted.BaseDataset, "", "Name ASC, SSNString ASC", DataViewRowState.CurrentRows)
 
                     For Each ocwResidents In oJobsSorted
@@ -166,7 +166,7 @@ Public Class ucPayrollReports
                 Dim oPayGrades As New JobPayGradesList
                 ' This report gets every pay grade from this lookup, not the checked levels. _Jobs
                 ' is passed with whatever filter or sort it last had.
-                oPayGrades.DBFind(True, JobPayGradesList.DBFindEnum.DBFindFromFacilityID, 0)
+                oPayGrades.DBFind(True, JobPayGradesList.DBFindEnum.All, 0)
                 RunPerformancePayReport(Destination, cmbLocation1.SelectedItem.DataValue, dtFrom, dtTo, _Jobs, oPayGrades)
             End If
 
@@ -222,7 +222,7 @@ Public Class ucPayrollReports
             cmbYear.SelectedIndex = cmbYear.Items.Count - 1
         End If
 
-        If GlobalSettings.UserOptions.PayrollMethod = Transaction.PayrollType.Prisontrak OrElse (GlobalSettings.UserOptions.PayrollMethod = Transaction.PayrollType.PosseTrakUSM AndAlso (GlobalSettings.UserOptions.PagePerPayGrade OrElse GlobalSettings.UserOptions.PayrollDeductionFormat = FinancialEntity.PayrollDeductionFormat.UnifiedAccount)) Then
+        If GlobalSettings.UserOptions.PayrollMethod = Transaction.PayrollType.Prisontrak OrElse (GlobalSettings.UserOptions.PayrollMethod = Transaction.PayrollType.PosseTrakUSM AndAlso (GlobalSettings.UserOptions.PagePerPayGrade OrElse GlobalSettings.UserOptions.PayrollDeductionFormat = FinancialEntity.PayrollDeductionFormat.WV)) Then
             chkPayReport.Visible = True
             lblPickJobs.Visible = True
         Else
@@ -276,8 +276,8 @@ Public Class ucPayrollReports
     End Sub
 
     Private Sub LoadJobs()
-        _Jobs.DBFind(True, ResidentWorkerJobList.DBFindEnum.DBFindByFacilityAndJobType, CurrentFacility.FacilityID, 0)
-        _PayGrades.DBFind(True, JobPayGradesList.DBFindEnum.FindFromFacilityID, 0)
+        _Jobs.DBFind(True, ResidentWorkerJobList.DBFindEnum.AllByFacility, GlobalSettings.CurrentFacility.FacilityID, 0)
+        _PayGrades.DBFind(True, JobPayGradesList.DBFindEnum.All, 0)
 
         'Sort the jobs by name
         _Jobs.ActivateFilter("", "Name ASC", DataViewRowState.CurrentRows)

@@ -33,7 +33,7 @@ Public Class ucPerDiemReports
         Dim vli As ValueListItem
         cmbCustomers.Items.Clear()
 
-        _Customers.DBFind(True, FinancialEntityList.DBFindEnum.FinancialEntitiesOfType, FinancialEntity.EntityGroupEnum.Customer)
+        _Customers.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Customer)
         _Customers.ActivateFilter("", "Name ASC", DataViewRowState.CurrentRows)
         For Each pCustomer As FinancialEntity In _Customers
             ' Only active customers are offered, in name order.

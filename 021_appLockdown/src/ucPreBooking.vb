@@ -52,7 +52,7 @@ Public Class ucPreBooking
         ' Start must run before any money command, because _PreBookingFund is used for deposits
         ' and disbursements. If the configured fund is not found, this throws and the list is
         ' never loaded.
-        Funds.DBFind(UseCache:=True, SearchType:=FinancialEntityList.DBFindEnum.EntityID, SearchCriteria:=Globals.GlobalSettings.UserOptions.PreBookingFundID)
+        Funds.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Globals.GlobalSettings.UserOptions.PreBookingFundID)
         If Funds.Count > 0 Then
             _PreBookingFund = Funds.Item(0)
         Else
@@ -76,7 +76,7 @@ Public Class ucPreBooking
         If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.PreBookingDisburse) Then
             cmdDisburse.Enabled = False
         End If
-        If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.AllowResidentFundTransfer) Then
+        If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.PreBooking) Then
             cmdMerge.Enabled = False
         End If
 
@@ -85,8 +85,8 @@ Public Class ucPreBooking
     End Sub
 
     Private Function LoadPreBookings()
-        _PreBookings.DBFind(UseCache:=True, SearchType:=PreBookingList.DBFindEnum.FindByLockedStatus)
-        _PreBookings.ActivateFilter(SortExpression:="LastName ASC")
+        _PreBookings.DBFind(True, PreBookingList.DBFindEnum.NotFinalized)
+        _PreBookings.ActivateFilter(sort:="LastName ASC")
 
         BindPreBookingGrid()
     End Function
@@ -151,7 +151,7 @@ Public Class ucPreBooking
             Dim kdrawers As New CashDrawerList
             kdrawers.DBFind(CashDrawerList.DBFindEnum.ByID, Globals.GlobalSettings.UserOptions.KioskCashDrawer)
             If kdrawers.Count > 0 Then
-                If kdrawers(0).BookingKioskStatus = CashDrawer.BookingKioskStatuses.Active Then
+                If kdrawers(0).BookingKioskStatus = CashDrawer.BookingKioskStatuses.[NORMAL] Then
                     ' Immediate collection needs all of these: the kiosk is enabled, the kiosk
                     ' drawer is found and Active, manual money input is disallowed, and
                     ' pre-booking is cash only. If any one fails, the deposit is not immediate.
@@ -163,11 +163,9 @@ Public Class ucPreBooking
         End If
         ' The host form must be a frmPreBookingMerge, or this cast throws. The deposit screen
         ' receives the pre-booking fund from Start, and it receives the new or selected PreBooking
-        ' through CreateNewPrebooking.
-        DirectCast(ParentForm, frmPreBookingMerge).InmateAdd(AddEntity:=_PreBookingFund, UseCash:=True, UseCheck:=False, UseMoneyOrder:=False, UseCredit:=False,
-                                                          AllowNonCash:=Not Globals.GlobalSettings.UserOptions.EnableHoldInterface,
-                                                          Purpose:=frmAdd.PaymentTasks.Deposit, DoImmediate:=ImmediateCollect, DoNotHold:=False,
-                                                          CreateNewPrebooking:=PreBooking)
+        ' as its last argument.
+        DirectCast(ParentForm, frmPreBookingMerge).InmateAdd(_PreBookingFund, True, Nothing, False, False, Not Globals.GlobalSettings.UserOptions.EnableHoldInterface,
+                                                          frmAdd.PaymentTasks.Deposit, ImmediateCollect, False, PreBooking)
     End Sub
     Private Sub cmdAddFunds_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddFunds.Click
         If gridPreBookings.Selected.Rows.Count > 0 Then
@@ -186,7 +184,7 @@ Public Class ucPreBooking
                 Dim Resident As New FinancialEntityList
                 ' ResidentEntityID must be set by the host. If no resident matches, the merge
                 ' silently does nothing.
-                Resident.DBFind(UseCache:=True, SearchType:=FinancialEntityList.DBFindEnum.EntityID, SearchCriteria:=ResidentEntityID)
+                Resident.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, ResidentEntityID)
                 If Resident.Count > 0 Then
                     Dim Response As DialogResult = MessageBox.Show(String.Format("Are you sure you want to merge this Pre-Booking with {0}?", Resident.Item(0).DisplayName), "Confirm Merge", MessageBoxButtons.YesNo)
 
@@ -260,7 +258,7 @@ Public Class ucPreBooking
 
             ' The debit option is offered only when debit cards are enabled and the user may
             ' disburse. Otherwise the cash/check screen opens directly.
-            If Globals.GlobalSettings.UserOptions.DebitCardsEnabled AndAlso Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.AllowDisburse) Then
+            If Globals.GlobalSettings.UserOptions.DebitCardsEnabled AndAlso Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.PreBookingDisburse) Then
                 Dim PaymentTypeChoice As New frmCustomPrompt
                 PaymentTypeChoice.MessageText = "Select the type of disbursement you would like to perform."
                 PaymentTypeChoice.Button1Text = "Debit Card"

@@ -21,7 +21,7 @@ Public Class ucPropertyGroups
 
         ' Only New and Delete are hidden for users without CanEditSecurity. Double-click editing
         ' is not gated here.
-        If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CanEditSecurity) Then
+        If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ManagePropertyKits) Then
             cmdNew.Visible = False
             lblDeleteGroup.Visible = False
         End If
@@ -180,11 +180,11 @@ Public Class ucPropertyGroups
 
         'Determine if the property group is tied to any kit items
         Dim kil As New PropertyKitItemList
-        kil.DBFind(True, PropertyKitItemList.DBFindEnum.ByPropertyGroupID, gridProperty.Selected.Rows(0).Cells("PropertyGroupID").Value)
+        kil.DBFind(True, PropertyKitItemList.DBFindEnum.ByPropertyGroupIDActive, gridProperty.Selected.Rows(0).Cells("PropertyGroupID").Value)
         If kil.Count > 0 Then
             Dim kl As New PropertyKitList
             Dim sSource As New System.Text.StringBuilder
-            kl.DBFind(True, PropertyKitList.DBFindEnum.ByPropertyKitItemList, kil.BuildIDList(PropertyKitItemList.IDListTypeEnum.ForPropertyKitList))
+            kl.DBFind(True, PropertyKitList.DBFindEnum.ByIDList, kil.BuildIDList(PropertyKitItemList.IDListTypeEnum.PropertyKitID))
 
             Dim n As Integer = 0
             For Each kit As PropertyKit In kl
@@ -225,7 +225,7 @@ Public Class ucPropertyGroups
             Else
                 intSelectedPropertyGroupID = 0
             End If
-            pgl.DBFind()
+            pgl.DBFind(PropertyGroupList.DBFindEnum.All)
             ' The group to edit is matched by GroupName text against all groups, not by ID. If
             ' nothing matches, the dialog opens with PropertyEdit unset.
             oPropertyEdit = pgl.Find(CType(gridProperty.Selected.Rows(0).Cells("GroupName").Text, String))

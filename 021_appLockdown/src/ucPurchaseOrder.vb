@@ -49,7 +49,7 @@ Public Class ucPurchaseOrder
     ''' </summary>
     Public Sub Start()
         _Users.DBFind(libLockdown.UserList.DBFindEnum.AllUsers, 0)
-        _Vendors.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.eByGroupSorted, libLockdown.FinancialEntity.EntityGroupEnum.Vendor)
+        _Vendors.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityGroup, libLockdown.FinancialEntity.EntityGroupEnum.Vendor)
         LoadInventoryLocationCombo(cmbInventoryLocations, lblInventoryLocation)
         cmbInventoryLocations.SelectedIndex = 0
         LoadPurchaseOrders()
@@ -80,7 +80,7 @@ Public Class ucPurchaseOrder
                 PurchaseOrders.DBFind(True, libLockdown.TransactionList.DBFindEnum.ByTransactionType, 0)
                 lblShowAll.Text = "Show Active"
             Else
-                PurchaseOrders.DBFind(True, libLockdown.TransactionList.DBFindEnum.eOpenPurchaseOrderOrReceiptItems, 0)
+                PurchaseOrders.DBFind(True, libLockdown.TransactionList.DBFindEnum.PurchaseOrdersActive, 0)
                 lblShowAll.Text = "Show All"
             End If
 
@@ -353,10 +353,10 @@ Public Class ucPurchaseOrder
     Private Sub _POIO_OrderSelected(File As System.IO.FileInfo, Customer As libLockdown.FinancialEntity) Handles _POIO.OrderSelected
 
         _POImport = New libLockdown.TFPurchaseOrderIO
-        _POImport.Type = libLockdown.TFPurchaseOrderIO.ExportType.eTransactionImport
+        _POImport.Type = libLockdown.TFPurchaseOrderIO.ExportType.ToMainWarehouse
         _POImport.FileName = File.FullName
         ' Imported receipt files are always read in this one format.
-        _POImport.Format = libLockdown.TFPurchaseOrderIO.PurchaseOrderFormatEnum.ePetrey
+        _POImport.Format = libLockdown.TFPurchaseOrderIO.PurchaseOrderFormatEnum.TFFormat
 
         ' With review on, the header read from the file opens the receive screen so staff can
         ' check it before saving. Otherwise the receipt is imported directly.
@@ -438,7 +438,7 @@ Public Class ucPurchaseOrder
 
                         t.Export()
 
-                    Case libLockdown.TFFileIOBase.POExportFormats.Petrey
+                    Case libLockdown.TFFileIOBase.POExportFormats.SKUAndQtyOnly
 
                         Dim po As New libLockdown.PetreyPOExport
                         ' Named vendor name plus PO reference, e.g. "VendorA" and 1042 give

@@ -152,7 +152,7 @@ Public Class ucPurchaseOrderEdit
             VendorProducts = New VendorProductList
             ' VendorProducts is replaced before the grid is rebound. InitializeRow runs during
             ' binding and looks up each row in this list.
-            VendorProducts.DBFind(VendorProductList.DBFindEnum.EntityID, Vendor.EntityID)
+            VendorProducts.DBFind(VendorProductList.DBFindEnum.ByEntityIDAll, Vendor.EntityID)
 
             'load gridpo with products.
             gridPO.BeginUpdate()
@@ -464,13 +464,13 @@ Public Class ucPurchaseOrderEdit
                         'export to vendor?
                         If GlobalSettings.UserOptions.EnablePOExport("") Then
                             Select Case GlobalSettings.UserOptions.POExportFormat("")
-                                Case TFFileIOBase.POExportFormats.Custom_SpecificVendor
+                                Case TFFileIOBase.POExportFormats.Standard
                                     ' Custom export runs only for the one vendor set in the
                                     ' options.
                                     If _Vendor.EntityID = GlobalSettings.UserOptions.POExportVendorID("") Then
                                         trans.Export()
                                     End If
-                                Case TFFileIOBase.POExportFormats.PetreySearch
+                                Case TFFileIOBase.POExportFormats.SKUAndQtyOnly
                                     Dim pex As New PetreyPOExport()
                                     pex.FileName = Path.Combine(GlobalSettings.StationConfig.SiteFolder, _Vendor.Name & trans.Reference & ".csv")
                                     ' The shared name keeps the "[SiteFolder]" token in place of
@@ -528,7 +528,7 @@ Public Class ucPurchaseOrderEdit
         System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
         ' Inventory products must be loaded before the grid is rebound. InitializeRow looks up
         ' each row's reorder point and vendor ranks in _InvProducts.
-        _InvProducts.DBFind(True, InventoryProductList.DBFindEnum.InventoryLocationID, Inventory.InventoryID)
+        _InvProducts.DBFind(True, InventoryProductList.DBFindEnum.ByInventoryID, Inventory.InventoryID)
         DisplayPurchaseOrder()
         System.Windows.Forms.Cursor.Current = Cursors.Default
 

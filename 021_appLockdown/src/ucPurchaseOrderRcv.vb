@@ -48,9 +48,9 @@ Public Class ucPurchaseOrderRcv
 
         If ImportFile IsNot Nothing Then
             _POImport = New TFPurchaseOrderIO
-            _POImport.Type = TFPurchaseOrderIO.ExportType.PurchaseOrderReceipt
+            _POImport.Type = TFPurchaseOrderIO.ExportType.FromMainWarehouse
             _POImport.FileName = ImportFile.FullName
-            _POImport.Format = TFPurchaseOrderIO.PurchaseOrderFormatEnum.Dunbar
+            _POImport.Format = TFPurchaseOrderIO.PurchaseOrderFormatEnum.TFFormat
             _POImport.Inventory = _Inventory
             _POImport.POReceiptDirectImport = False
             Try
@@ -89,7 +89,7 @@ Public Class ucPurchaseOrderRcv
             If _PurchaseOrders.Count > 0 Then
                 _PurchaseOrder = _PurchaseOrders(0)
                 _VendorEntityID = _PurchaseOrder.PrimaryEntityID
-                _VendorProducts.DBFind(libLockdown.VendorProductList.DBFindEnum.ByVendorEntityID, _VendorEntityID)
+                _VendorProducts.DBFind(libLockdown.VendorProductList.DBFindEnum.ByEntityIDAll, _VendorEntityID)
                 txtComment.Text = _PurchaseOrder.CommentOrig
                 nmPONumber.Value = _PurchaseOrder.Reference
                 nmInvoiceID.Value = _PurchaseOrder.InvoiceID
@@ -600,7 +600,7 @@ Public Class ucPurchaseOrderRcv
     ''' </summary>
     Private Sub _POImport_POLineItemRead(ByVal OrderCode As Integer, ByVal Qty As Integer, ByVal Value As Integer) Handles _POImport.POLineItemRead
         Try
-            Dim PODetail As libLockdown.InventoryDetail = _PODetails.Find(InventoryDetailList.FindEnum.ByVendorOrderCode, OrderCode)
+            Dim PODetail As libLockdown.InventoryDetail = _PODetails.Find(InventoryDetailList.FindEnum.ByOrderCode, OrderCode)
             For Each RcvRow As Infragistics.Win.UltraWinGrid.UltraGridRow In gridPO.Rows
                 If RcvRow.Cells("InventoryDetailID").Value = PODetail.InventoryDetailID Then
                     RcvRow.Cells("UnitsReceived").Value = Qty

@@ -26,7 +26,7 @@ Public Class ucRecurringJobAssignment
         DisplayGrid()
         DisplayJobs()
         UcAccountFind1.Select()
-        If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.Flag_EDIT_SCHEDULE_TEMPLATE) Then
+        If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.PayrollJobEdit) Then
             cmdSave.Enabled = False
             cmdRemove.Enabled = False
             UcAccountFind1.Enabled = False

@@ -201,8 +201,8 @@ Public Class ucReleaseGroup2
         'check to see if there is ability to pay, if an inmate needs this money to settle
         Dim MM As Boolean = False
 
-        If Resident.GetResidentAccountBalance(ResidentBalanceType.ResidentBalanceTypeEnum.JailTime, GlobalSettings.CashDrawer.BankAccountID) > 0 Or
-           Resident.GetResidentAccountBalance(ResidentBalanceType.ResidentBalanceTypeEnum.UnpaidBond, GlobalSettings.CashDrawer.BankAccountID) > 0 Then
+        If Resident.GetResidentAccountBalance(ResidentBalanceType.ResidentBalanceTypeEnum.Held, GlobalSettings.CashDrawer.BankAccountID) > 0 Or
+           Resident.GetResidentAccountBalance(ResidentBalanceType.ResidentBalanceTypeEnum.Bail, GlobalSettings.CashDrawer.BankAccountID) > 0 Then
             MM = True
         End If
 
@@ -368,7 +368,7 @@ Public Class ucReleaseGroup2
                                 ' the bank account.
                                 If Not GlobalSettings.CashDrawer.CashDrawerID = GlobalSettings.UserOptions.SavingsCashDrawerID("") Then
                                     Dim tranList As New TransactionList
-                                    tranList.DBFind(True, TransactionList.DBFindEnum.ParentID, idReleaseTransaction)
+                                    tranList.DBFind(True, TransactionList.DBFindEnum.ChildTransactions, idReleaseTransaction)
 
                                     Dim cdList As New CashDrawerList
                                     cdList.DBFind(CashDrawerList.DBFindEnum.ByID, tranList.Item(0).CashDrawerID)
@@ -492,11 +492,11 @@ Public Class ucReleaseGroup2
 
                 ' Users without DisplayAllInmates only see residents matching the primary resident
                 ' restriction. Otherwise the restriction list stays empty.
-                If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.DisplayAllInmates) = False Then
+                If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.Restrictions) = False Then
                     _RestrictionList.dbfind(libLockdown.RestrictionList.DBFindEnum.ByID, GlobalSettings.UserOptions.PrimaryResidentRestriction(""))
                 End If
 
-                ResidentList.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.DBFindByEntityTypeAndFirstNameLastName, FinancialEntity.EntityGroupEnum.Resident, Nothing, Nothing, _RestrictionList, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
+                ResidentList.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident, Nothing, Nothing, _RestrictionList, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
 
                 For Each ListResident As FinancialEntity In ResidentList
                     If ListResident.GetPrimaryAccountBalance(GlobalSettings.CashDrawer.BankAccountID) > lngMaxBalanceToInclude Then
@@ -554,7 +554,7 @@ Public Class ucReleaseGroup2
             If Not Me.DesignMode Then
                 ' The savings check number can only be edited by users who have the
                 ' SetScheduledReleaseDate permission.
-                If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.SetScheduledReleaseDate) = False Then
+                If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ChangeCheckNumber) = False Then
                     Me.nmSavingsCheck.Enabled = False
                 End If
             End If

@@ -43,8 +43,8 @@ Partial Public Class ucResBalancePrinting
 
     Dim _GroupOperation As clDatabase.SearchParameterGroup.LogicalOperationEnum = clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation
 
-    Dim _DebtLetterMode As FinancialEntity.DebtLetterTypes = FinancialEntity.DebtLetterTypes.Collection
-    Dim _ResidentIDMode As FinancialEntity.ResidentIDTypes = FinancialEntity.ResidentIDTypes.ResidentID
+    Dim _DebtLetterMode As FinancialEntity.DebtLetterTypes = FinancialEntity.DebtLetterTypes.Second
+    Dim _ResidentIDMode As FinancialEntity.ResidentIDTypes = FinancialEntity.ResidentIDTypes.ResidentIDString
 
     Dim _ShowMergedMode As Boolean = True
 
@@ -88,7 +88,7 @@ Partial Public Class ucResBalancePrinting
             ' Missed Payment mode is used only when the 2nd letter is off and payment plans are
             ' on.
             If Not GlobalSettings.UserOptions.DebtLetter2Enabled AndAlso GlobalSettings.UserOptions.PaymentPlansEnabled Then
-                _DebtLetterMode = FinancialEntity.DebtLetterTypes.MissedPayments
+                _DebtLetterMode = FinancialEntity.DebtLetterTypes.MissedPayment
                 lblDebtLetterMode.Text = "Missed Payment"
             Else
                 lblDebtLetterMode.Text = "2nd Letter"
@@ -106,7 +106,7 @@ Partial Public Class ucResBalancePrinting
 
             lblDebtLetterMode.Visible = False
             lblDebtLetterMode.Text = "1st Letter"
-            _DebtLetterMode = FinancialEntity.DebtLetterTypes.Collection
+            _DebtLetterMode = FinancialEntity.DebtLetterTypes.Second
 
         End If
 
@@ -149,7 +149,7 @@ Partial Public Class ucResBalancePrinting
         DisplayQuickDates()
         DisplayManualResidentRestrictions()
 
-        _Restrictions.dbfind(RestrictionList.DBFindEnum.dbfDefaultRestrictions, 0)
+        _Restrictions.dbfind(RestrictionList.DBFindEnum.All, 0)
 
         LoadGroupsPicker(clbGroups)
 
@@ -169,7 +169,7 @@ Partial Public Class ucResBalancePrinting
     Private Sub LoadBankAccounts()
 
         Dim BankAccounts As New BankAccountList
-        Call BankAccounts.DBFind(BankAccountList.DBFindEnum.dbfBankAccountsActive, "0")
+        Call BankAccounts.DBFind(BankAccountList.DBFindEnum.All, "0")
 
         cmbBankAccount.Items.Clear()
         cmbBankAccount.Visible = True
@@ -207,7 +207,7 @@ Partial Public Class ucResBalancePrinting
             _BankAccount = cmbBankAccount.Value
 
         Catch ex As Exception
-            LogToLog4Net(ex.Message, EventLogType.Caught_Exception, Log4NetLog)
+            LogToLog4Net(ex.Message, EventLogType.[Error], Log4NetLog)
             Globals.GlobalSettings.Database.RollbackTransaction()
         End Try
 
@@ -432,7 +432,7 @@ Partial Public Class ucResBalancePrinting
         cmbManualRestrictions.Clear()
 
         Dim RestrictionList As New RestrictionList
-        RestrictionList.dbfind(RestrictionList.DBFindEnum.dbfManualResidentRestrictions, 0)
+        RestrictionList.dbfind(RestrictionList.DBFindEnum.AllActiveManualAssign, 0)
 
         Dim TblRestriction As Restriction
         For Each TblRestriction In RestrictionList

@@ -111,8 +111,8 @@ Partial Public Class ucResBalancePrinting
     End Sub
 
     Private Sub lblInmateID_Click(sender As Object, e As EventArgs) Handles lblInmateID.Click
-        _ResidentIDMode = If(_ResidentIDMode = FinancialEntity.ResidentIDTypes.ResidentID, FinancialEntity.ResidentIDTypes.BookingID, FinancialEntity.ResidentIDTypes.ResidentID)
-        lblInmateID.Text = If(_ResidentIDMode = FinancialEntity.ResidentIDTypes.ResidentID, "Resident ID", "Booking ID")
+        _ResidentIDMode = If(_ResidentIDMode = FinancialEntity.ResidentIDTypes.ResidentIDString, FinancialEntity.ResidentIDTypes.BookingID, FinancialEntity.ResidentIDTypes.ResidentIDString)
+        lblInmateID.Text = If(_ResidentIDMode = FinancialEntity.ResidentIDTypes.ResidentIDString, "Resident ID", "Booking ID")
     End Sub
 
     Private Sub lblAbandonedAccountForfeituresIDSelect_Click(sender As Object, e As EventArgs) Handles lblAbandonedAccountForfeituresIDSelect.Click
@@ -123,14 +123,14 @@ Partial Public Class ucResBalancePrinting
     ''' <summary>The letter chosen for the debt letters, among those the options enable.</summary>
     Private Sub lblDebtLetterMode_Click(sender As Object, e As EventArgs) Handles lblDebtLetterMode.Click
         Dim Modes As New List(Of FinancialEntity.DebtLetterTypes)
-        If GlobalSettings.UserOptions.DebtLetter2Enabled Then Modes.Add(FinancialEntity.DebtLetterTypes.Collection)
-        If GlobalSettings.UserOptions.DebtLetter3Enabled Then Modes.Add(FinancialEntity.DebtLetterTypes.ThirdLetter)
-        If GlobalSettings.UserOptions.PaymentPlansEnabled Then Modes.Add(FinancialEntity.DebtLetterTypes.MissedPayments)
+        If GlobalSettings.UserOptions.DebtLetter2Enabled Then Modes.Add(FinancialEntity.DebtLetterTypes.Second)
+        If GlobalSettings.UserOptions.DebtLetter3Enabled Then Modes.Add(FinancialEntity.DebtLetterTypes.Third)
+        If GlobalSettings.UserOptions.PaymentPlansEnabled Then Modes.Add(FinancialEntity.DebtLetterTypes.MissedPayment)
         If Modes.Count = 0 Then Exit Sub
         _DebtLetterMode = Modes((Modes.IndexOf(_DebtLetterMode) + 1) Mod Modes.Count)
         Select Case _DebtLetterMode
-            Case FinancialEntity.DebtLetterTypes.MissedPayments : lblDebtLetterMode.Text = "Missed Payment"
-            Case FinancialEntity.DebtLetterTypes.ThirdLetter : lblDebtLetterMode.Text = "3rd Letter"
+            Case FinancialEntity.DebtLetterTypes.MissedPayment : lblDebtLetterMode.Text = "Missed Payment"
+            Case FinancialEntity.DebtLetterTypes.Third : lblDebtLetterMode.Text = "3rd Letter"
             Case Else : lblDebtLetterMode.Text = "2nd Letter"
         End Select
     End Sub
@@ -204,7 +204,7 @@ Partial Public Class ucResBalancePrinting
             End If
             If chkScheduledPaymentsSummary.Checked Then
                 Dim Plans As New AutoTransactionList
-                Plans.DBFind(AutoTransactionList.DBFindEnum.dbOrderByEntityID, 0)
+                Plans.DBFind(AutoTransactionList.DBFindEnum.All, 0)
                 Plans.ActivateFilter("IsActive=1", "", DataViewRowState.CurrentRows)
                 RunResidentListReport(Destination, New rptScheduledPaymentsSummary With {.AutoTransactions = Plans}, "Scheduled Payments Summary")
             End If
@@ -231,7 +231,7 @@ Partial Public Class ucResBalancePrinting
         Dim Residents As FinancialEntityList = GetResidents(SubTitle)
         If ByHousing Then Residents.ActivateFilter("", HousingFilter, DataViewRowState.CurrentRows)
         Dim Accounts As New AccountList
-        Accounts.DBFind(True, AccountList.DBFindEnum.FindByAccountType, AccountList.AccountType.Liability)
+        Accounts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.LIAB_RESIDENT_BALANCES)
         Dim BalanceDate As Date = If(IndigentsOnly, dtIndigentDate.Value, dtBalanceEnd.Value)
         Report.Residents = Residents
         Report.Accounts = Accounts
@@ -271,7 +271,7 @@ Partial Public Class ucResBalancePrinting
             Children.DBFind(False, TransactionList.DBFindEnum.ChildTransactions, Release.TransactionID)
         Next
         Dim Accounts As New AccountList
-        Accounts.DBFind(True, AccountList.DBFindEnum.FindByAccountType, AccountList.AccountType.Liability)
+        Accounts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.LIAB_RESIDENT_BALANCES)
         Dim SubTitle As String = PrintedSubTitle()
         Dim Report As New rptReleasesBetweenDates With {.DateStart = StartDate, .DateEnd = EndDate}
         Report.Residents = GetResidents(SubTitle)

@@ -39,12 +39,12 @@ Public Class ucResHousing
         If Globals.GlobalSettings.UserOptions.PrimaryResidentRestriction() > 0 Then
             Dim Restriction As New RestrictionList()
             'fetch the primary resident restriction object
-            Restriction.dbfind(RestrictionList.DBFindEnum.PrimaryKey, Globals.GlobalSettings.UserOptions.PrimaryResidentRestriction())
+            Restriction.dbfind(RestrictionList.DBFindEnum.ByID, Globals.GlobalSettings.UserOptions.PrimaryResidentRestriction())
 
             If Globals.GlobalSettings.UserOptions.HousingGridWithPreordersOnly() = True Then
                 Throw New NotImplementedException("Housing grid preorder option is not supported with a primary resident restriction specified.")
             Else
-                Me.Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.FindByRestriction201InmateType, FinancialEntity.EntityGroupEnum.Resident, Nothing, Nothing, Restriction, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
+                Me.Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident, Nothing, Nothing, Restriction, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
             End If
 
 
@@ -52,9 +52,9 @@ Public Class ucResHousing
 
             'otherwise just do a normal inmate search
             If Globals.GlobalSettings.UserOptions.HousingGridWithPreordersOnly() = True Then
-                Me.Residents.DBFind(True, FinancialEntityList.DBFindEnum.MostRecentInmatePreorderTicketedInActiveAlertsPreorderTicket, FinancialEntity.EntityGroupEnum.Resident)
+                Me.Residents.DBFind(True, FinancialEntityList.DBFindEnum.WithOrderPreorders, FinancialEntity.EntityGroupEnum.Resident)
             Else
-                Me.Residents.DBFind(True, FinancialEntityList.DBFindEnum.FindByRestriction201InmateType, FinancialEntity.EntityGroupEnum.Resident)
+                Me.Residents.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident)
             End If
         End If
 
@@ -219,7 +219,7 @@ Public Class ucResHousing
         Dim TempList As New FinancialEntityList()
 
         'read whole table into housing
-        Housing.DBFind(True, FinancialEntityList.DBFindEnum.FindByRestriction201InmateType, FinancialEntity.EntityGroupEnum.Resident)
+        Housing.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident)
 
         For Each TempHousing In Residents
             'loop through existing edited housing list

@@ -47,13 +47,13 @@ Public Class ucResidentDebtCollectionList
 
         ' Reset Last Export is visible by default, so it is hidden here unless TRIP/SDC is enabled
         ' and the user has AdminMenu rights.
-        If Globals.GlobalSettings.UserOptions.TripOrSDCEnabled = False OrElse Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.AdminMenu) = False Then
+        If Globals.GlobalSettings.UserOptions.TripOrSDCEnabled = False OrElse Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.IsManager) = False Then
             UltraExplorerBar1.Groups("Common Tasks").Items("Reset Last Export").Visible = False
         End If
     End Sub
 
     Private Sub LoadTransactionGrid()
-        Transactions.DBFind(True, TransactionList.DBFindEnum.BuildDebtTransfers, Transaction.ComboTypeEnum.DebtTransfers)
+        Transactions.DBFind(True, TransactionList.DBFindEnum.ComboTransactionsByComboType, Transaction.ComboTypeEnum.DebtTransferCombo)
     End Sub
 
     ''' <summary>
@@ -137,8 +137,8 @@ Public Class ucResidentDebtCollectionList
                     Dim tlTemp As New TransactionList
                     Dim totalWrite As Long
                     Dim trnTemp As Transaction
-                    tlTemp.DBFind(True, TransactionList.DBFindEnum.Detail, gridTransactions.Selected.Rows(0).Cells("TransactionID").Value)
-                    efl.DBFind(True, FinancialEntityList.DBFindEnum.DebtTransferIndividualFirm, tlTemp.BuildPrimaryEntityIDList)
+                    tlTemp.DBFind(True, TransactionList.DBFindEnum.TransactionByID, gridTransactions.Selected.Rows(0).Cells("TransactionID").Value)
+                    efl.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, tlTemp.BuildPrimaryEntityIDList)
                     For Each en As FinancialEntity In efl
                         totalWrite = 0
                         tlTemp.ActivateFilter("PrimaryEntityID = " & en.EntityID)
@@ -164,9 +164,9 @@ Public Class ucResidentDebtCollectionList
                     tfsTemp = New TransactionList
                     tempAgency = New FinancialEntityList
                     tempIndividual = New FinancialEntityList
-                    tfsTemp.DBFind(True, TransactionList.DBFindEnum.Detail, gridTransactions.Selected.Rows(0).Cells("TransactionID").Value)
-                    tempAgency.DBFind(True, FinancialEntityList.DBFindEnum.DebtTransferIndividualFirm, tfsTemp.BuildPrimaryEntityIDList)
-                    tempIndividual.DBFind(True, FinancialEntityList.DBFindEnum.DebtTransferIndividualFirm, tfsTemp.BuildPrimaryEntityIDList)
+                    tfsTemp.DBFind(True, TransactionList.DBFindEnum.TransactionByID, gridTransactions.Selected.Rows(0).Cells("TransactionID").Value)
+                    tempAgency.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, tfsTemp.BuildPrimaryEntityIDList)
+                    tempIndividual.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, tfsTemp.BuildPrimaryEntityIDList)
                     For Each en As FinancialEntity In tempAgency
                         Dim totalWrite As Long = 0
                         ' Both lists are narrowed to the current entity before summing, so
@@ -206,9 +206,9 @@ Public Class ucResidentDebtCollectionList
                         If gridTransactions.Selected.Rows.Count > 0 Then
                             Try
                                 Dim tfs As New TransactionList
-                                tfs.DBFind(True, TransactionList.DBFindEnum.Detail, gridTransactions.Selected.Rows(0).Cells("TransactionID").Value)
+                                tfs.DBFind(True, TransactionList.DBFindEnum.TransactionByID, gridTransactions.Selected.Rows(0).Cells("TransactionID").Value)
                                 Select Case Globals.GlobalSettings.UserOptions.DebtExportFormat
-                                    Case ExportDataFormatEnum.TRIP
+                                    Case DebtExportFormat.TRIP
                                         ' Export is allowed only if the last export is not after
                                         ' the last import, or if there has never been an import.
                                         ' Otherwise the exception is shown by the Catch below.
@@ -217,12 +217,12 @@ Public Class ucResidentDebtCollectionList
                                             ' export to now. Without one, it covers the last 8
                                             ' days.
                                             If Globals.GlobalSettings.UserOptions.LastTRIPExport > DefaultDate Then
-                                                tfs.DBFind(False, TransactionList.DBFindEnum.DebtTransferTRIP, 0, Globals.GlobalSettings.UserOptions.LastTRIPExport, Date.Now)
+                                                tfs.DBFind(False, TransactionList.DBFindEnum.DebtsByDateRange, 0, Globals.GlobalSettings.UserOptions.LastTRIPExport, Date.Now)
                                                 ' The date moves to now before the file is written.
                                                 ' If Export throws, the new date is already stored.
                                                 Globals.GlobalSettings.UserOptions.LastTRIPExport() = DateTime.Now
                                             Else
-                                                tfs.DBFind(False, TransactionList.DBFindEnum.DebtTransferTRIP, 0, DateTime.Now.AddDays(-8), Date.Now)
+                                                tfs.DBFind(False, TransactionList.DBFindEnum.DebtsByDateRange, 0, DateTime.Now.AddDays(-8), Date.Now)
                                                 Globals.GlobalSettings.UserOptions.LastTRIPExport() = DateTime.Now
                                             End If
                                             tfs.DBFind(False, TransactionList.DBFindEnum.ExportedDebtFirst, 0, 0, 0)
@@ -231,17 +231,17 @@ Public Class ucResidentDebtCollectionList
                                         Else
                                             Throw New Exception("Debt could not be exported: You have not imported since your last export.")
                                         End If
-                                    Case ExportDataFormatEnum.SDC
+                                    Case DebtExportFormat.SDC
                                         Dim sdcExporter As New SDCDebtFile
                                         If Globals.GlobalSettings.UserOptions.LastTRIPExport <= Globals.GlobalSettings.UserOptions.LastTRIPImport OrElse Globals.GlobalSettings.UserOptions.LastTRIPImport = DefaultDate Then
                                             If Globals.GlobalSettings.UserOptions.LastTRIPExport > DefaultDate Then
                                                 ' The SDC query takes three leading zeros before the
                                                 ' dates, while TRIP takes one. Keep each argument
                                                 ' layout with its format.
-                                                tfs.DBFind(False, TransactionList.DBFindEnum.DebtTransferTRIP, 0, 0, 0, Globals.GlobalSettings.UserOptions.LastTRIPExport, Date.Now)
+                                                tfs.DBFind(False, TransactionList.DBFindEnum.DebtsByDateRange, 0, 0, 0, Globals.GlobalSettings.UserOptions.LastTRIPExport, Date.Now)
                                                 Globals.GlobalSettings.UserOptions.LastTRIPExport() = DateTime.Now
                                             Else
-                                                tfs.DBFind(False, TransactionList.DBFindEnum.DebtTransferTRIP, 0, 0, 0, DateTime.Now.AddDays(-8), Date.Now)
+                                                tfs.DBFind(False, TransactionList.DBFindEnum.DebtsByDateRange, 0, 0, 0, DateTime.Now.AddDays(-8), Date.Now)
                                                 Globals.GlobalSettings.UserOptions.LastTRIPExport() = DateTime.Now
                                             End If
                                             tfs.DBFind(False, TransactionList.DBFindEnum.ExportedDebtFirst, 0, 0, 0)
@@ -270,27 +270,27 @@ Public Class ucResidentDebtCollectionList
                 If gridTransactions.Selected.Rows.Count > 0 Then
                     Try
                         Dim tfs As New TransactionList
-                        tfs.DBFind(True, TransactionList.DBFindEnum.Detail, gridTransactions.Selected.Rows(0).Cells("TransactionID").Value)
+                        tfs.DBFind(True, TransactionList.DBFindEnum.TransactionByID, gridTransactions.Selected.Rows(0).Cells("TransactionID").Value)
                         Select Case Globals.GlobalSettings.UserOptions.DebtExportFormat
-                            Case ExportDataFormatEnum.ProfessionalPlacement
+                            Case DebtExportFormat.PPS
                                 Dim ppExporter As New ProfessionalPlacementExport
                                 ' Professional Placement and HES both write the same fixed file
                                 ' name in DebtExportFolder.
                                 ppExporter.FileName = IO.Path.Combine(Globals.GlobalSettings.UserOptions.DebtExportFolder, "Collection.csv")
                                 ppExporter.Export(tfs)
-                            Case ExportDataFormatEnum.HandsEnterprises
+                            Case DebtExportFormat.HES
                                 Dim hesExporter As New HESDebtExport
                                 hesExporter.FileName = IO.Path.Combine(Globals.GlobalSettings.UserOptions.DebtExportFolder, "Collection.csv")
                                 hesExporter.Export(tfs)
-                            Case ExportDataFormatEnum.TRIP
+                            Case DebtExportFormat.TRIP
                                 ' Same import/export guard and date window as in ReExport. Keep
                                 ' the two in step.
                                 If Globals.GlobalSettings.UserOptions.LastTRIPExport <= Globals.GlobalSettings.UserOptions.LastTRIPImport OrElse Globals.GlobalSettings.UserOptions.LastTRIPImport = DefaultDate Then
                                     If Globals.GlobalSettings.UserOptions.LastTRIPExport > DefaultDate Then
-                                        tfs.DBFind(False, TransactionList.DBFindEnum.DebtTransferTRIP, 0, Globals.GlobalSettings.UserOptions.LastTRIPExport, Date.Now)
+                                        tfs.DBFind(False, TransactionList.DBFindEnum.DebtsByDateRange, 0, Globals.GlobalSettings.UserOptions.LastTRIPExport, Date.Now)
                                         Globals.GlobalSettings.UserOptions.LastTRIPExport() = DateTime.Now
                                     Else
-                                        tfs.DBFind(False, TransactionList.DBFindEnum.DebtTransferTRIP, 0, DateTime.Now.AddDays(-8), Date.Now)
+                                        tfs.DBFind(False, TransactionList.DBFindEnum.DebtsByDateRange, 0, DateTime.Now.AddDays(-8), Date.Now)
                                         Globals.GlobalSettings.UserOptions.LastTRIPExport() = DateTime.Now
                                     End If
                                     tfs.DBFind(False, TransactionList.DBFindEnum.ExportedDebtFirst, 0, 0, 0)
@@ -299,15 +299,15 @@ Public Class ucResidentDebtCollectionList
                                 Else
                                     Throw New Exception("Debt could not be exported: You have not imported since your last export.")
                                 End If
-                            Case ExportDataFormatEnum.SDC
+                            Case DebtExportFormat.SDC
                                 Dim sdcExporter As New SDCDebtFile
                                 If Globals.GlobalSettings.UserOptions.LastTRIPExport <= Globals.GlobalSettings.UserOptions.LastTRIPImport OrElse Globals.GlobalSettings.UserOptions.LastTRIPImport = DefaultDate Then
                                     EventLogEntry(Me.GetType, "LastTripExport:" & Globals.GlobalSettings.UserOptions.LastTRIPExport.ToString, EventLogType.Error)
                                     If Globals.GlobalSettings.UserOptions.LastTRIPExport > CDate("1/1/1900") Then
-                                        tfs.DBFind(False, TransactionList.DBFindEnum.DebtTransferTRIP, 0, 0, 0, Globals.GlobalSettings.UserOptions.LastTRIPExport, Date.Now)
+                                        tfs.DBFind(False, TransactionList.DBFindEnum.DebtsByDateRange, 0, 0, 0, Globals.GlobalSettings.UserOptions.LastTRIPExport, Date.Now)
                                         Globals.GlobalSettings.UserOptions.LastTRIPExport() = DateTime.Now
                                     Else
-                                        tfs.DBFind(False, TransactionList.DBFindEnum.DebtTransferTRIP, 0, 0, 0, DateTime.Now.AddDays(-8), Date.Now)
+                                        tfs.DBFind(False, TransactionList.DBFindEnum.DebtsByDateRange, 0, 0, 0, DateTime.Now.AddDays(-8), Date.Now)
                                         Globals.GlobalSettings.UserOptions.LastTRIPExport() = DateTime.Now
                                     End If
                                     tfs.DBFind(False, TransactionList.DBFindEnum.ExportedDebtFirst, 0, 0, 0)
@@ -316,7 +316,7 @@ Public Class ucResidentDebtCollectionList
                                 Else
                                     Throw New Exception("Debt could not be exported: You have not imported since your last export.")
                                 End If
-                            Case ExportDataFormatEnum.PayMyJailer
+                            Case DebtExportFormat.PMJ
                                 ' When PayMyJailerOnlyNewDebts is off, nothing is exported, yet
                                 ' "Export Complete" is still shown.
                                 If Globals.GlobalSettings.UserOptions.PayMyJailerOnlyNewDebts Then
@@ -332,8 +332,8 @@ Public Class ucResidentDebtCollectionList
                                     restr.dbfind(RestrictionList.DBFindEnum.ByID, Globals.GlobalSettings.UserOptions.PayMyJailerResidentRestrictionID)
                                     ' Excluded entities are looked up only when the configured
                                     ' restriction exists. Otherwise the excluded list stays empty.
-                                    If restr.Count > 0 Then firmEntitiesExcluded.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.DebtTransferIndividualFirm, strPrimaryEntityIDs, Nothing, Nothing, restr)
-                                    firmEntities.DBFind(True, FinancialEntityList.DBFindEnum.DebtTransferIndividualFirm, strPrimaryEntityIDs, "", "")
+                                    If restr.Count > 0 Then firmEntitiesExcluded.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.EntityIDList, strPrimaryEntityIDs, Nothing, Nothing, restr)
+                                    firmEntities.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, strPrimaryEntityIDs, "", "")
                                     pmjExporter.Entities = firmEntities
                                     pmjExporter.EntitiesExcluded = firmEntitiesExcluded
                                     ' msg is read after Export. Any text is shown as a warning,
@@ -370,7 +370,7 @@ Public Class ucResidentDebtCollectionList
                     ' shows the error.
                     tempEntity = productFundList.Item(0)
                     fundSubEntities.DBFind(True, FinancialEntityList.DBFindEnum.ExternalFunds, tempEntity.LedgerReference)
-                    payableAccountList.DBFind(True, AccountList.DBFindEnum.FundSubEntities, AccountList.AccountType.Payable)
+                    payableAccountList.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.LIAB_RESIDENT_PAYABLES)
                     ' Limits payables to the sub-accounts of this fund's ledger.
                     payableAccountList.ActivateFilter("SubAccountKey = " & tempEntity.LedgerReference)
 

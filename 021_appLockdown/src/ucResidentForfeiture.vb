@@ -79,7 +79,7 @@ Public Class ucResidentForfeiture
         Dim BankAccountList As New BankAccountList
         Dim Item As Infragistics.Win.ValueListItem
 
-        BankAccountList.DBFind(BankAccountList.DBFindEnum.LoadBankTransfer, "0")
+        BankAccountList.DBFind(BankAccountList.DBFindEnum.All, "0")
 
         Me.cmbBankAccount.Items.Clear()
         Me.cmbBankAccount.Visible = True
@@ -174,7 +174,7 @@ Public Class ucResidentForfeiture
 
             UnbindResidentGrid()
 
-            Me.Residents.DBFind(True, FinancialEntityList.DBFindEnum.ResidentsForForfeiture, Me.nmMaxBalance.Value, CDate("1/1/1900"), MaxDayDate(ReleaseDate), _BankAccount.BankAccountID)
+            Me.Residents.DBFind(True, FinancialEntityList.DBFindEnum.ResidentsCloseBetweenDatesWithBalanceBelow, Me.nmMaxBalance.Value, CDate("1/1/1900"), MaxDayDate(ReleaseDate), _BankAccount.BankAccountID)
 
             If Me.Residents.Count > 0 Then Me.gridResidents.Visible = True
 
@@ -297,12 +297,12 @@ Public Class ucResidentForfeiture
                     NewForfeiture.ForfeitureDate = ForfeitureDate
                     NewForfeiture.DBNew()
 
-                    Dim SpendableAccountSearch As String = "AccountNumber = " & Account.AccountNumberEnum.Spendable
+                    Dim SpendableAccountSearch As String = "AccountNumber = " & AccountList.AccountType.LIAB_RESIDENT_BALANCES
                     Dim DebtTransaction As Transaction
                     For Each Resident In Residents
                         Dim BillID As Long = 0
                         Dim sTransactions As New TransactionList
-                        sTransactions.DBFind(True, TransactionList.DBFindEnum.LoadDebtForForfeiture, Resident.EntityID)
+                        sTransactions.DBFind(True, TransactionList.DBFindEnum.UnclearedBillsByEntityID, Resident.EntityID)
 
                         Dim DebtTotal As Long
                         Dim ForfeitureAmount As Long
@@ -318,7 +318,7 @@ Public Class ucResidentForfeiture
 
                             For Each DebtTransaction In sTransactions
                                 If ForfeitureAmount > 0 Then
-                                    BillID = DebtTransaction.BillPayment(DebtTransaction, Nothing, ForfeitureAmount, Now(), Now(), BillPaymentAmount, _BankAccount.BankAccountID)   'Pay toward each debt until the money runs out for the resident
+                                    BillID = DebtTransaction.BillPayment(DebtTransaction, Nothing, ForfeitureAmount, Now(), Now(), BillPaymentAmount, _BankAccount.BankAccountID, False)   'Pay toward each debt until the money runs out for the resident
 
                                     Dim TransDetail As New TransactionDetail
                                     Dim nTransDetails As New TransactionDetailList
@@ -353,7 +353,7 @@ Public Class ucResidentForfeiture
                             Dim nTransactions As New TransactionList
                             ' This tags the site-fund side of the forfeiture bill, so the run can
                             ' be traced by ForfeitureID.
-                            nTransactions.DBFind(True, TransactionList.DBFindEnum.LoadSiteFundBillTransaction, BillID)
+                            nTransactions.DBFind(True, TransactionList.DBFindEnum.TransactionByID, BillID)
                             If nTransactions.Count > 0 Then
                                 Dim nTransaction As Transaction = nTransactions(0)
                                 Dim TransDetail As New TransactionDetail
@@ -410,7 +410,7 @@ Public Class ucResidentForfeiture
                         Try
                             ShowReport(ViewPrintEnum.Print, CollectionsReport)
                         Catch ex As Exception
-                            MsgBoxLog(ex.Message)
+                            MsgBoxLog("Error Printing Report", ErrorMsgType.ErrorMsg, "", ex.Message)
                         End Try
                     End If
 
@@ -465,7 +465,7 @@ Public Class ucResidentForfeiture
         If Resident Is Nothing = False Then
             e.Row.Cells("Balance").Value = MoneyFormat(Resident.GetMaxDisbursement(_BankAccount.BankAccountID))
 
-            Dim SpendableBalance As Integer = Resident.GetResidentAccountBalance(ResidentBalanceType.ResidentBalanceTypeEnum.All, _BankAccount.BankAccountID)
+            Dim SpendableBalance As Integer = Resident.GetResidentAccountBalance(ResidentBalanceType.ResidentBalanceTypeEnum.Main, _BankAccount.BankAccountID)
             Dim TotalDebt As Long = Resident.GetTotalDebt()
 
             e.Row.Cells("Spendable Balance").Value = MoneyFormat(SpendableBalance)

@@ -40,7 +40,7 @@ Public Class ucResidentJobEdit
 
         ' Inactive residents are refused only when the option is on and the account is in the
         ' inmate group. Other inactive accounts load normally.
-        If Globals.GlobalSettings.UserOptions.DisableTransactionsOnClosedResidents AndAlso Inmate.IsActive = False AndAlso Inmate.EntityGroup = FinancialEntity.EntityGroupEnum.InmateGroup Then
+        If Globals.GlobalSettings.UserOptions.DisableTransactionsOnClosedResidents AndAlso Inmate.IsActive = False AndAlso Inmate.EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then
             MsgBox("The resident " & Inmate.DisplayNameID & " is currently inactive.  You must reopen them to continue.")
             UcAccountFind1.Clear()
             UcAccountFind1.Focus()
@@ -151,7 +151,7 @@ Public Class ucResidentJobEdit
             Case ShowJobAssignments.ActiveMyFacility
                 _JobAssignments.DBFind(True, JobAssignmentsList.DBFindEnum.AllActiveByFacilityID, _Inmate.EntityID, Globals.GlobalSettings.CurrentFacility.FacilityID)
             Case ShowJobAssignments.ActiveInactiveMyFacility
-                _JobAssignments.DBFind(True, JobAssignmentsList.DBFindEnum.Active_InactiveMyFacility, _Inmate.EntityID, Globals.GlobalSettings.CurrentFacility.FacilityID)
+                _JobAssignments.DBFind(True, JobAssignmentsList.DBFindEnum.AllByEntityIDFacilityID, _Inmate.EntityID, Globals.GlobalSettings.CurrentFacility.FacilityID)
             Case ShowJobAssignments.All
                 _JobAssignments.DBFind(True, JobAssignmentsList.DBFindEnum.All, _Inmate.EntityID, Globals.GlobalSettings.CurrentFacility.FacilityID)
         End Select

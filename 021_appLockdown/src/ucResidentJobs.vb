@@ -17,7 +17,7 @@ Public Class ucResidentJobs
     Public Sub Start()
         Me.DisplayJobs(False)
 
-        If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.DPANew) Then
+        If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.PayrollJobEdit) Then
             Me.cmdNew.Enabled = False
         End If
     End Sub
@@ -46,7 +46,7 @@ Public Class ucResidentJobs
     Public Sub gridJobs_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles gridJobs.DoubleClick
         If Me.gridJobs.Selected.Rows.Count > 0 Then
             ' Editing needs DPAAll, checked on every double-click; adding needs DPANew.
-            If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.DPAAll) Then
+            If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.PayrollJobEdit) Then
                 Dim EditForm As New frmJobEdit
                 EditForm._JobList = _ResidentJobs
                 EditForm.JobID = CInt(gridJobs.Selected.Rows(0).Cells("ResidentWorkerJobID").Value)

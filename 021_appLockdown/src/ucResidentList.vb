@@ -41,7 +41,7 @@ Public Class ucResidentList
         ' Stopped first so each FindDuplicates call runs one search.
         timDuplicateSearch.Enabled = False
         NewEntities = New libLockdown.FinancialEntityList
-        NewEntities.DBFind(True, FinancialEntityList.DBFindEnum.ByLastName, _LastName)
+        NewEntities.DBFind(True, FinancialEntityList.DBFindEnum.LastNameAll, _LastName)
         NewEntities.ActivateFilter("", "Name ASC", DataViewRowState.CurrentRows)
         BindResidentGrid()
     End Sub

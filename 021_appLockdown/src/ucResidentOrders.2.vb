@@ -275,21 +275,21 @@ Partial Public Class ucResidentOrders
         Dim rr As RestrictionRuleList
         ' Users with access to all facilities keep an empty restriction list and no rules, so
         ' their lookup is not narrowed to the primary restriction.
-        If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.AllFacilities) Then
-            r.DBFind(RestrictionList.DBFindEnum.SelectedRestriction, Globals.GlobalSettings.UserOptions.PrimaryResidentRestriction)
+        If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.Restrictions) Then
+            r.DBFind(RestrictionList.DBFindEnum.ByID, Globals.GlobalSettings.UserOptions.PrimaryResidentRestriction)
             rr = Globals.GlobalSettings.PrimaryListRules
         End If
         If _IsCredit Then
             ' A credit user limited to one facility, at a site with several facilities, gets the
             ' facility credit list by sale entity IDs. The restriction list and rules are not used
             ' for that lookup.
-            If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.AllFacilities) AndAlso Globals.GlobalSettings.Facilities.Count > 1 Then
-                Me.Residents.DBFind(True, FinancialEntityList.DBFindEnum.CreditFacilityList, Globals.GlobalSettings.UserOptions.DefaultSaleEntityID, Globals.GlobalSettings.UserOptions.IndigentSalesEntityID, False)
+            If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.Restrictions) AndAlso Globals.GlobalSettings.Facilities.Count > 1 Then
+                Me.Residents.DBFind(True, FinancialEntityList.DBFindEnum.WithPendingCreditForSaleEntities, Globals.GlobalSettings.UserOptions.DefaultSaleEntityID, Globals.GlobalSettings.UserOptions.IndigentSalesEntityID, False)
             Else
-                Me.Residents.DBFind(True, FinancialEntityList.DBFindEnum.CreditList, , , , False, r, rr)
+                Me.Residents.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident, Nothing, Nothing, False, r, rr)
             End If
         Else
-            Me.Residents.DBFind(True, FinancialEntityList.DBFindEnum.SaleList, , , , False, r, rr)
+            Me.Residents.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident, Nothing, Nothing, False, r, rr)
         End If
 
         If Me.Residents.Count > 0 Then
@@ -382,13 +382,13 @@ Partial Public Class ucResidentOrders
         Dim entities As New FinancialEntityList
         entities.DBAddToList(Entity)
         transactions.DBFind(True, TransactionList.DBFindEnum.TransactionByID, InvoiceTrans)
-        Invoices.DBFind(InvoiceList.DBFindEnum.InvoiceKey, transactions(0).InvoiceID)
-        If Globals.GlobalSettings.UserOptions.INVResidentReceiptFormat = Lookup1001ID.InvoiceLayoutOptionEnum.ReceiptClickAndBuy Then
+        Invoices.DBFind(InvoiceList.DBFindEnum.ByInvoiceID, transactions(0).InvoiceID)
+        If Globals.GlobalSettings.UserOptions.INVResidentReceiptFormat = InventoryReceiptFormats.InventoryReceiptTypes.Mobile55MM Then
             ' Detail lines are limited to the day after the invoice was finalized, from
             ' DateFinalized to DateFinalized plus one day.
-            invoicedetails.DBFind(True, libLockdown.InvoiceDetailList.DBFindEnum.ResidentPickupInvoiceDetail, Invoices(0).InvoiceID, 0, Invoices(0).DateFinalized, Invoices(0).DateFinalized.AddDays(1))
+            invoicedetails.DBFind(True, libLockdown.InvoiceDetailList.DBFindEnum.ByInvoiceID, Invoices(0).InvoiceID, 0, Invoices(0).DateFinalized, Invoices(0).DateFinalized.AddDays(1))
         Else
-            invoicedetails.DBFind(True, InvoiceDetailList.DBFindEnum.ResidentInvoiceDetail, Invoices(0).InvoiceID, 0, Invoices(0).DateFinalized, Invoices(0).DateFinalized.AddDays(1))
+            invoicedetails.DBFind(True, InvoiceDetailList.DBFindEnum.ByInvoiceID, Invoices(0).InvoiceID, 0, Invoices(0).DateFinalized, Invoices(0).DateFinalized.AddDays(1))
         End If
 
         ' Fewer than one copy is raised to one. Three copies print three times with 5 seconds

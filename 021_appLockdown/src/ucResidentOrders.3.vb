@@ -42,7 +42,7 @@ Partial Public Class ucResidentOrders
                 'nothing was posted, and thats ok.
             End Try
             Dim ResidentPreorders As New libLockdown.PreorderList
-            ResidentPreorders.DBFind(True, PreorderList.DBFindEnum.dbfByCustomerID, Entity.EntityID)
+            ResidentPreorders.DBFind(True, PreorderList.DBFindEnum.EntityUnposted, Entity.EntityID)
             ' After onsite posting, the resident joins the grid only if preorders remain for later
             ' posting.
             If ResidentPreorders.Count > 0 Then
@@ -111,7 +111,7 @@ Partial Public Class ucResidentOrders
             'nothing was posted, and thats ok.
         End Try
         Dim ResidentPreorders As New libLockdown.PreorderList
-        ResidentPreorders.DBFind(True, PreorderList.DBFindEnum.dbfByCustomerID, Entity.EntityID)
+        ResidentPreorders.DBFind(True, PreorderList.DBFindEnum.EntityUnposted, Entity.EntityID)
         If ResidentPreorders.Count > 0 Then
             Residents.DBAddToList(Entity)
             BindResidentGrid()
@@ -226,16 +226,16 @@ Partial Public Class ucResidentOrders
         ' it.
         If IsCredit Then ' we didnt check for restrictions for credit entries so...
             Dim DetailList As New InvoiceDetailList
-            DetailList.DBFind(True, libLockdown.InvoiceDetailList.DBFindEnum.dbfByFinancialEntity, defaultEntity.EntityID)
+            DetailList.DBFind(True, libLockdown.InvoiceDetailList.DBFindEnum.BySalesEntity, defaultEntity.EntityID)
             ' When both settings name the same fund, this is skipped so its details are not loaded
             ' twice.
             If Not defaultEntity.EntityID = IndigentSales.EntityID Then
-                DetailList.DBFind(False, libLockdown.InvoiceDetailList.DBFindEnum.dbfByFinancialEntity, IndigentSales.EntityID)
+                DetailList.DBFind(False, libLockdown.InvoiceDetailList.DBFindEnum.BySalesEntity, IndigentSales.EntityID)
             End If
             Dim RestrictionFunds As New FinancialEntityList
             RestrictionFunds.DBFind(True, FinancialEntityList.DBFindEnum.dbfRestrictionAndFeature, 0)
             For Each entity As libLockdown.FinancialEntity In RestrictionFunds
-                DetailList.DBFind(False, libLockdown.InvoiceDetailList.DBFindEnum.dbfByFinancialEntity, entity.EntityID)
+                DetailList.DBFind(False, libLockdown.InvoiceDetailList.DBFindEnum.BySalesEntity, entity.EntityID)
             Next
             If DetailList.Count < 1 Then
                 MsgBox("There is nothing to post.")
@@ -284,7 +284,7 @@ Partial Public Class ucResidentOrders
             Dim NowMinusOneMonth As Date = Now.AddMonths(-1)
             Dim TransList As New TransactionList
             If Globals.GlobalSettings.UserOptions.ImmediatelyPrintOnSiteCommissary("") Then
-                TransList.DBFind(TransactionList.DBFindEnum.dbfByTypeAndDateRange, Transaction.TransactionType.Deposit, 0, NowMinusOneMonth, NowPlusOneDay)
+                TransList.DBFind(TransactionList.DBFindEnum.TransactionsByTypeEntityDate, Transaction.TransactionType.Deposit, 0, NowMinusOneMonth, NowPlusOneDay)
                 If TransList.Count > 0 Then
                     TransList.ActivateFilter("", "DatePosted DESC", DataViewRowState.CurrentRows)
                     NowMinusOneMonth = TransList(0).DatePosted.AddSeconds(10)
@@ -304,8 +304,8 @@ Partial Public Class ucResidentOrders
             If Globals.GlobalSettings.UserOptions.ImmediatelyPrintOnSiteCommissary("") Then
                 ' This reruns the same query with the start moved past the newest earlier deposit,
                 ' so each transaction here came from the InvoiceAllOrders call above.
-                TransList.DBFind(TransactionList.DBFindEnum.dbfByTypeAndDateRange, Transaction.TransactionType.Deposit, 0, NowMinusOneMonth, NowPlusOneDay)
-                If Globals.GlobalSettings.UserOptions.INVResidentReceiptFormat("") = InvoiceReportListing.ResidentReceipts Then
+                TransList.DBFind(TransactionList.DBFindEnum.TransactionsByTypeEntityDate, Transaction.TransactionType.Deposit, 0, NowMinusOneMonth, NowPlusOneDay)
+                If Globals.GlobalSettings.UserOptions.INVResidentReceiptFormat("") = InventoryReceiptFormats.InventoryReceiptTypes.Thermal80MM Then
                     'were printing this by each transaction instead of entire list
                     Dim icm_Details As New InvoiceDetailList
                     Dim RL As New FinancialEntityList
@@ -315,13 +315,13 @@ Partial Public Class ucResidentOrders
                         icm_Details.DBFind(True, InvoiceDetailList.DBFindEnum.ByInvoiceID, t.InvoiceID)
                         RL.Clear()
                         For Each item As libLockdown.InvoiceDetail In icm_Details
-                            RL.DBFind(False, FinancialEntityList.DBFindEnum.dbfByCustomerID, item.OrderEntityID)
+                            RL.DBFind(False, FinancialEntityList.DBFindEnum.EntityID, item.OrderEntityID)
                         Next
                         For Each resident As FinancialEntity In RL
                             PrintOrderReceipt(modPrinting.ViewPrintEnum.Print, t.TransactionID, resident)
                         Next
                     Next
-                ElseIf Globals.GlobalSettings.UserOptions.INVResidentReceiptFormat("") = InvoiceReportListing.CF242_ViewAndPrint Then
+                ElseIf Globals.GlobalSettings.UserOptions.INVResidentReceiptFormat("") = InventoryReceiptFormats.InventoryReceiptTypes.ContinuousLetter Then
                     Dim copies As Integer = Globals.GlobalSettings.UserOptions.ImmediateOnsitePostingReceiptCopies("")
                     ' A configured copy count of zero or less still prints one copy.
                     If copies < 1 Then
@@ -335,7 +335,7 @@ Partial Public Class ucResidentOrders
                         End If
 
                     Next
-                ElseIf Globals.GlobalSettings.UserOptions.INVResidentReceiptFormat("") = InvoiceReportListing.invoiceReceipt Then
+                ElseIf Globals.GlobalSettings.UserOptions.INVResidentReceiptFormat("") = InventoryReceiptFormats.InventoryReceiptTypes.EasyPickTractor Then
                     For Each trans As Transaction In TransList
                         Dim invoiceDetails As New InvoiceDetailList
                         Dim invoices As New InvoiceList
@@ -348,7 +348,7 @@ Partial Public Class ucResidentOrders
                             ' invoice.
                             invoiceDetails.DBFind(True, InvoiceDetailList.DBFindEnum.ByPostingID, transDetails.Item(0).PostingID)
                             invoices.DBFind(InvoiceList.DBFindEnum.ByInvoiceID, invoiceDetails.Item(0).InvoiceID)
-                            entities.DBFind(True, FinancialEntityList.DBFindEnum.dbfInvoiceReceiptsByInvoiceIDOnly, invoiceDetails.Item(0).InvoiceID)
+                            entities.DBFind(True, FinancialEntityList.DBFindEnum.WithOrdersOnInvoice, invoiceDetails.Item(0).InvoiceID)
                             If invoices.Count > 0 Then
                                 RunPrintInvoiceReceipts(modPrinting.ViewPrintEnum.Print, modReports.SortOrder.ByID, invoices.Item(0), entities, invoiceDetails)
                             Else
@@ -367,7 +367,7 @@ Partial Public Class ucResidentOrders
                 RunPrintOffsiteInvoiceReceipts(modPrinting.ViewPrintEnum.Print)
             End If
 
-            If Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.ViewandPrintInvoices) Then
+            If Globals.GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.CustomerInvoiceReports) Then
                 If Globals.GlobalSettings.UserOptions.InvoicePrintAfterPosting("") Then
                     ' Bypass runs never open invoice screens. A final invoice takes precedence
                     ' over customer invoices.

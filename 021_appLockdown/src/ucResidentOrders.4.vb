@@ -219,7 +219,7 @@ Partial Public Class ucResidentOrders
                     Dim idl As New InvoiceDetailList
                     ' Only detail lines with a positive pending credit for this resident are
                     ' fetched.
-                    idl.DBFind(True, InvoiceDetailList.DBFindEnum.dbfByEntityIDPendingCreditPositive, CLng(gridResidents.Selected.Rows(0).Cells("EntityID").Text))
+                    idl.DBFind(True, InvoiceDetailList.DBFindEnum.OrderEntityPendingCredits, CLng(gridResidents.Selected.Rows(0).Cells("EntityID").Text))
                     For Each idtl As InvoiceDetail In idl
                         idtl.QtyPendingCredit = 0
                         idtl.CreditReason = 0
@@ -228,7 +228,7 @@ Partial Public Class ucResidentOrders
                     Next
                 Else
                     Dim pl As New PreorderList
-                    pl.DBFind(True, PreorderList.DBFindEnum.dbfByEntityID, CLng(gridResidents.Selected.Rows(0).Cells("EntityID").Text))
+                    pl.DBFind(True, PreorderList.DBFindEnum.EntityUnposted, CLng(gridResidents.Selected.Rows(0).Cells("EntityID").Text))
                     ' The loop ends only when pl is empty, so each pass must take the first entry
                     ' out of the list; deleting one resident's preorders walks index 0 every time.
                     Do Until pl.Count = 0
@@ -267,7 +267,7 @@ Partial Public Class ucResidentOrders
             If result = MsgBoxResult.Yes Then
                 If Me.IsCredit Then
                     Dim idl As New InvoiceDetailList
-                    idl.DBFind(True, InvoiceDetailList.DBFindEnum.dbfByEntityIDPendingCreditPositive, CLng(gridResidents.Rows(i).Cells("EntityID").Text))
+                    idl.DBFind(True, InvoiceDetailList.DBFindEnum.OrderEntityPendingCredits, CLng(gridResidents.Rows(i).Cells("EntityID").Text))
                     For Each idtl As InvoiceDetail In idl
                         idtl.QtyPendingCredit = 0
                         idtl.CreditReason = 0
@@ -276,7 +276,7 @@ Partial Public Class ucResidentOrders
                     Next
                 Else
                     Dim pl As New PreorderList
-                    pl.DBFind(True, PreorderList.DBFindEnum.dbfByEntityID, CLng(gridResidents.Rows(i).Cells("EntityID").Text))
+                    pl.DBFind(True, PreorderList.DBFindEnum.EntityUnposted, CLng(gridResidents.Rows(i).Cells("EntityID").Text))
                     Do Until pl.Count = 0
                         pl(0).Delete()
                         pl(0).DBUpdate(Nothing)
@@ -336,13 +336,13 @@ Partial Public Class ucResidentOrders
 
         ' Restrictions apply only to users without CommissaryChargesMenuAccess; other users get an
         ' empty restriction list and no rules.
-        If Not GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.CommissaryChargesMenuAccess) Then
-            restrictionlist.dbfind(libLockdown.RestrictionList.DBFindEnum.dbfBySK, GlobalSettings.UserOptions.PrimaryResidentRestriction)
+        If Not GlobalSettings.CurrentUser.IsAllowed(libLockdown.User.UserAccessFlag.Restrictions) Then
+            restrictionlist.dbfind(libLockdown.RestrictionList.DBFindEnum.ByID, GlobalSettings.UserOptions.PrimaryResidentRestriction)
             restrictionrules = GlobalSettings.PrimaryListRules
         End If
-        tmpList.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.dbfResidentsActiveOnlyWithCalculations, "", 0, 0, False, restrictionlist, restrictionrules, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
+        tmpList.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.ActiveGroup, libLockdown.FinancialEntity.EntityGroupEnum.Resident, 0, 0, False, restrictionlist, restrictionrules, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
         ' Preorders are limited to the residents found above, passed as their ID list.
-        tmpPreorders.DBFind(True, libLockdown.PreorderList.DBFindEnum.dbfByEntityIDList, GlobalSettings.UserOptions.DefaultSaleEntityID, tmpList.BuildEntityIDListString)
+        tmpPreorders.DBFind(True, libLockdown.PreorderList.DBFindEnum.UnpostedBySaleEntityAndResidentList, GlobalSettings.UserOptions.DefaultSaleEntityID, tmpList.BuildEntityIDListString)
         tmpproducts.DBFind(True, ProductList.DBFindEnum.All, 0)
 
         Dim myreport As New rptINVResDetailPreview
@@ -398,7 +398,7 @@ Partial Public Class ucResidentOrders
         Dim mycombo As New Infragistics.Win.UltraWinEditors.UltraComboEditor
         Dim myselection As Object
         Dim sl As SortedList = New SortedList
-        GlobalSettings.Locations.ActivateFilter("Type = " & Location.LocationTypeFlags.Location1, "Name ASC", DataViewRowState.CurrentRows)
+        GlobalSettings.Locations.ActivateFilter("Type = " & libLockdown.Location.LocationType.Location1, "Name ASC", DataViewRowState.CurrentRows)
         Dim reslocs As DataSet
         reslocs = FinancialEntityList.DBLoadDS(libLockdown.FinancialEntityList.DBLoadEnum.Location1, 0, 0, 0)
         Dim alLocs As New ArrayList

@@ -57,11 +57,11 @@ Public Class ucResidentProperty
         ' loaded yet.
         If _ResidentPropertyList Is Nothing Then
             _PropertyGroupList = New PropertyGroupList
-            _PropertyGroupList.DBFind(PropertyGroupList.DBFindEnum.FindByPropertyGroupTypeID, 0)
+            _PropertyGroupList.DBFind(PropertyGroupList.DBFindEnum.All, 0)
         End If
         ' Users without the property groups right lose New, Bulk and Retire; double-click editing
         ' is blocked separately.
-        If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.RESIDENT_PROPERTY_GROUPS) = False Then
+        If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ResidentProperty) = False Then
             cmdNew.Visible = False
             cmdBulk.Visible = False
             cmdRetire.Visible = False
@@ -324,7 +324,7 @@ Public Class ucResidentProperty
         Dim Screen As frmPropertyEdit
         Dim List As FinancialEntityList
 
-        If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.RESIDENT_PROPERTY_GROUPS) = False Then Exit Sub
+        If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ResidentProperty) = False Then Exit Sub
 
         ' Only the first selected row is edited, and it is read fresh from the database by primary
         ' key rather than taken from the grid list.
@@ -563,13 +563,13 @@ Public Class ucResidentProperty
         ' within the selected inventory location.
         If _SelectedPropertyGroupID < 1 Then
             If _PropertyDisplay = PropertyDisplayList.Assigned Then
-                ResidentPropertyList.DBFind(True, ResidentPropertyList.DBFindEnum.FindActiveByEntityIDAssignedInvLocation, 0, 0, InventoryEntityID())
+                ResidentPropertyList.DBFind(True, ResidentPropertyList.DBFindEnum.AllActiveAssigned, 0, 0, InventoryEntityID())
             Else
-                ResidentPropertyList.DBFind(True, ResidentPropertyList.DBFindEnum.FindActiveByEntityIDPlusUnAssigned, 0, 0, InventoryEntityID())
+                ResidentPropertyList.DBFind(True, ResidentPropertyList.DBFindEnum.AllActiveUnassigned, 0, 0, InventoryEntityID())
             End If
         Else ' view by specific group
             If _PropertyDisplay = PropertyDisplayList.Assigned Then
-                ResidentPropertyList.DBFind(True, ResidentPropertyList.DBFindEnum.FindActiveByPropertyGroupID, _SelectedPropertyGroupID, 0, InventoryEntityID())
+                ResidentPropertyList.DBFind(True, ResidentPropertyList.DBFindEnum.ByGroupID, _SelectedPropertyGroupID, 0, InventoryEntityID())
             Else
                 ResidentPropertyList.DBFind(True, ResidentPropertyList.DBFindEnum.ByGroupIDUnassigned, _SelectedPropertyGroupID, 0, InventoryEntityID())
             End If

@@ -29,7 +29,7 @@ Public Class ucResidentReports
         Dim EndDate As Date = CDate(CDate(dtEndDate.Value).ToShortDateString & " 11:59:59 PM")
 
         If chkBalance.Checked Then
-            modReports.RunBalanceReport(Destination, _Resident, StartDate, EndDate, False, Globals.GlobalSettings.CashDrawer.BankAccountID, False, True)
+            modReports.RunBalanceReport(Destination, _Resident, StartDate, EndDate, False, Globals.GlobalSettings.CashDrawer.BankAccountID)
         End If
 
         If chkBalanceDetails.Checked Then

@@ -33,7 +33,7 @@ Public Class ucResidentWorkerPayment
         _Jobs.DBFind(True, ResidentWorkerJobList.DBFindEnum.AllByFacility, 0, 0)
 
         _Residents.Clear()
-        If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.JobPayrollCreateFins) Then
+        If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.PayrollPay) Then
             cmdPay.Enabled = True
         Else
             cmdPay.Enabled = False
@@ -43,12 +43,12 @@ Public Class ucResidentWorkerPayment
         dtEndDate.Value = Today
         _WarningIssued = False
 
-        If Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.JobPayroll) Then
+        If Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.PayrollEdit) Then
             Me.lblPayEntry.Enabled = False
             Me.lblPayEntry.Visible = False
         End If
 
-        If Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.JobPayrollCreateFins) Then
+        If Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.PayrollPay) Then
             cmdPay.Enabled = False
         End If
 
@@ -107,8 +107,8 @@ Public Class ucResidentWorkerPayment
 
         Dim lstSchedules As New TransactionList
         Dim dtLastPayment As Date
-        If GlobalSettings.UserOptions.PayrollDeductionFormat = FinancialEntity.PayrollDeductionFormat.FacilityComboEntries Then
-            lstSchedules.DBFind(True, TransactionList.DBFindEnum.FindByFacilityAndComboType, Transaction.ComboTypeEnum.FilingFee)
+        If GlobalSettings.UserOptions.PayrollDeductionFormat = FinancialEntity.PayrollDeductionFormat.WV Then
+            lstSchedules.DBFind(True, TransactionList.DBFindEnum.ComboTransactionsByComboType, Transaction.ComboTypeEnum.FilingFee)
             dtLastPayment = DefaultDate
             lstSchedules.ActivateFilter("IsVoided = 0", "DateWritten DESC", DataViewRowState.CurrentRows)
             If lstSchedules.Count > 0 Then
@@ -170,7 +170,7 @@ Public Class ucResidentWorkerPayment
                 Dim lngTransactionID As Long
                 Try
                     lngTransactionID = FinancialEntity.PayrollPayments(GlobalSettings.UserOptions.PayrollMethod, Nothing, objFund, "Payroll " & _StartDate.ToShortDateString & " to " & _EndDate.ToShortDateString, GlobalSettings.CashDrawer.BankAccountID, JobAssignments, _StartDate, _EndDate, Now, Now, "", blnFilingFees)
-                    If GlobalSettings.UserOptions.PayrollDeductionFormat = FinancialEntity.PayrollDeductionFormat.FacilityComboEntries Then
+                    If GlobalSettings.UserOptions.PayrollDeductionFormat = FinancialEntity.PayrollDeductionFormat.WV Then
                         If blnFilingFees Then
                             MessageBox.Show("Payroll Complete.  Filing fees were collected.  If they should not have been, please go to the transaction fix screen and void the filing fees Combo transaction.", "Payroll Complete")
                         Else
@@ -259,13 +259,13 @@ Public Class ucResidentWorkerPayment
             objAssignment = JobAssignments.Find(JobAssignmentsList.FindEnum.ByJobAssignmentID, e.Row.Cells("JobAssignmentID").Value)
 
             Select Case objPayGrade.PayType
-                Case JobPayGrade.PayTypes.Monthly, JobPayGrade.PayTypes.HoursWorked
+                Case JobPayGrade.PayTypes.MonthsAssigned, JobPayGrade.PayTypes.HoursWorked
                     intAssignedDaysInPeriod = objAssignment.AssignedDaysInPeriod(dtStartDate.Value, dtEndDate.Value)
-                Case JobPayGrade.PayTypes.Daily
+                Case JobPayGrade.PayTypes.DaysAssigned
                     intAssignedDaysInPeriod = objAssignment.UnpaidDaysWorked
-                Case JobPayGrade.PayTypes.EntryOnly
+                Case JobPayGrade.PayTypes.DaysWorked
                     decAssignedHoursInPeriod = objAssignment.UnpaidHoursWorked
-                Case JobPayGrade.PayTypes.MonthlyDailyPay
+                Case JobPayGrade.PayTypes.MonthsOverrideable
                     ' An UnpaidDaysWorked of -1 means no override was entered. Days are then
                     ' computed against the whole list so that overlapping assignments are taken
                     ' into account.
@@ -367,9 +367,9 @@ Public Class ucResidentWorkerPayment
         If Not _ResidentForRelease Is Nothing Then
             ' _AlreadyPaidWarnings is reset just before this call and its length is checked right
             ' after, so it holds whatever text the find returns.
-            JobAssignments.DBFind(True, JobAssignmentsList.DBFindEnum.FindPaymentRemainingsByResident, _ResidentForRelease.EntityID, GlobalSettings.CurrentFacility.FacilityID, _StartDate, _EndDate, _AlreadyPaidWarnings)
+            JobAssignments.DBFind(True, JobAssignmentsList.DBFindEnum.AllByEntityIDAndFacilityIDNoPaymentsInPeriod, _ResidentForRelease.EntityID, GlobalSettings.CurrentFacility.FacilityID, _StartDate, _EndDate, _AlreadyPaidWarnings)
         Else
-            JobAssignments.DBFind(True, JobAssignmentsList.DBFindEnum.FindPaymentRemainingsByFacility, 0, GlobalSettings.CurrentFacility.FacilityID, _StartDate, _EndDate, _AlreadyPaidWarnings)
+            JobAssignments.DBFind(True, JobAssignmentsList.DBFindEnum.AllByFacilityIDNoPaymentsInPeriod, 0, GlobalSettings.CurrentFacility.FacilityID, _StartDate, _EndDate, _AlreadyPaidWarnings)
         End If
 
         ' Default unpaid days are assigned before the overlap check so the check sees the days

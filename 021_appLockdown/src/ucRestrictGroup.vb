@@ -161,7 +161,7 @@ Public Class ucRestrictGroup
 
                     If res IsNot Nothing Then
                         If res.Count > 0 Then
-                            resAssignments.DBFind(RestrictionAssignmentList.DBFindEnum.GetByRestrictionID, inmateRestriction.RestrictionID)
+                            resAssignments.DBFind(RestrictionAssignmentList.DBFindEnum.ByRestrictionIDActive, inmateRestriction.RestrictionID)
                             Exclusions.DBFind(True, RestrictionRuleList.DBFindEnum.ByRestrictionID, inmateRestriction.RestrictionID)
 
 
@@ -290,12 +290,12 @@ Public Class ucRestrictGroup
             ' into Residents.
             If inmateRestriction.IsManualAssign = True Then
 
-                Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.GetAllByEntityGroupAndRestriction, FinancialEntity.EntityGroupEnum.Resident, 0, 0, PrimaryRestriction, SearchParameterGroup.LogicalOperationEnum.AndOperation)
+                Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident, 0, 0, PrimaryRestriction, SearchParameterGroup.LogicalOperationEnum.AndOperation)
 
             End If
 
             If inmateRestriction.IsAutoAssign = True Then
-                Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.GetAllByEntityGroupAndRestriction, FinancialEntity.EntityGroupEnum.Resident, 0, 0, PrimaryRestriction, False, SearchParameterGroup.LogicalOperationEnum.OrOperation, True, True)
+                Residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident, 0, 0, PrimaryRestriction, False, SearchParameterGroup.LogicalOperationEnum.OrOperation, True, True)
 
             End If
 

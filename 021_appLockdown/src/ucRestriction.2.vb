@@ -37,7 +37,7 @@ Partial Public Class ucRestriction
     End Property
 
     Private Sub LoadFundRestrictions()
-        FinancialEntityList1.DBFind(True, FinancialEntityList.DBFindEnum.All, FinancialEntity.EntityGroupEnum.Funds)
+        FinancialEntityList1.DBFind(True, FinancialEntityList.DBFindEnum.All, FinancialEntity.EntityGroupEnum.SiteFund)
         ' _Restriction must already be set. The grid shows every fund, and the funds linked to
         ' this restriction are loaded separately into _RestrictionFunds.
         _RestrictionFunds.DBFind(True, RestrictionFundList.DBFindEnum.ByRestrictionID, _Restriction.RestrictionID)
@@ -394,7 +394,7 @@ Partial Public Class ucRestriction
         End If
         If IsPageValid Then
             Dim oFacilities As New FacilityList
-            oFacilities.DBFind(FacilityList.DBFindEnum.ByFacilityGroupID, 0, True)
+            oFacilities.DBFind(FacilityList.DBFindEnum.All, 0, True)
             ' A facility is required only when auto-posting is on and more than one facility
             ' exists. A DataValue of 0 means no facility was chosen.
             If chkAutoPost.Checked AndAlso oFacilities.Count > 1 AndAlso cmbFacility.SelectedItem.DataValue = 0 Then

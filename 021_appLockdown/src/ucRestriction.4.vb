@@ -263,7 +263,7 @@ Partial Public Class ucRestriction
                     '-- decrement priorities if necessary.
                     If Restriction.PriorityLvl > 0 Then
                         Dim objRestrictions As New RestrictionList
-                        objRestrictions.DBFind(RestrictionList.DBFindEnum.FindPriorityNotEqual, "0")
+                        objRestrictions.DBFind(RestrictionList.DBFindEnum.AllWithPriorityLvl, "0")
                         For Each rx As Restriction In objRestrictions
                             If rx.PriorityLvl > Restriction.PriorityLvl Then
                                 rx.PriorityLvl -= 1

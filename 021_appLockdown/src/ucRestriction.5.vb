@@ -266,7 +266,7 @@ Partial Public Class ucRestriction
     Private Sub DisplayPricelists()
         Dim pll As New PriceListList
         Dim pl As PriceList
-        pll.DBFind(2, 0)
+        pll.DBFind(PriceListList.DBFindEnum.All, 0)
         pll.ActivateFilter("", "Name ASC")
 
         Dim iCurrent, iSelectedID As Integer
@@ -308,7 +308,7 @@ Partial Public Class ucRestriction
     '3.3.09 Customers
     Private Sub DisplayCustomerSites()
         Dim fel As New FinancialEntityList
-        fel.DBFind(, 1, FinancialEntity.EntityGroupEnum.Customer)
+        fel.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Customer)
         fel.ActivateFilter("", "Name ASC")
 
         Dim iCurrent, iSelectedID As Integer
@@ -405,7 +405,7 @@ Partial Public Class ucRestriction
 
         ' Only active funds that are not bond funds are offered. No Billing, with value 0, is
         ' selected unless the restriction's AutoBillingFundID matches a fund.
-        fel.DBFind(, 201, FinancialEntity.EntityGroupEnum.Fund)
+        fel.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.SiteFund)
         fel.ActivateFilter("IsActive = 1 and IsBondFund = 0", "Name ASC")
 
 
@@ -512,7 +512,7 @@ Partial Public Class ucRestriction
         ' Only Yes goes on to the file dialog; No and Cancel both abort. An empty filename, as
         ' when the dialog is cancelled, imports nothing.
         If MessageBox.Show("Importing Limits may overwrite existing values.  Are you sure?", "", MessageBoxButtons.YesNoCancel) = Windows.Forms.DialogResult.Yes Then
-            Dim filename As String = OpenFileDialogPath("Select a file to Import")
+            Dim filename As String = OpenFileDialogPath("Select a file to Import", "")
             If filename <> "" Then GridImporter.Import(filename, Me.gridProducts, "OrderCode")
         End If
     End Sub

@@ -76,7 +76,7 @@ Partial Public Class ucRestriction
     Dim List As New RestrictionList
     Dim ret As String = ""
     ' A facility must be selected in the combo before this runs.
-    List.dbfind(True, RestrictionList.DBFindEnum.ByFacility, Me.cmbFacility.SelectedItem.DataValue)
+    List.dbfind(True, RestrictionList.DBFindEnum.AllActiveForFacility, Me.cmbFacility.SelectedItem.DataValue)
 
     For Each r As Restriction In List
       ' A new restriction is checked against every entry, while a saved one skips its own row by

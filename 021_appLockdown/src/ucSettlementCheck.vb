@@ -408,10 +408,10 @@ Public Class ucSettlementCheck
 
         cmbToBankAccount.Items.Clear()
 
-        cashList.DBFind(libLockdown.CashDrawerList.DBFindEnum.FindForSaveOrSend, libLockdown.Globals.GlobalSettings.UserOptions.SavingsCashDrawerID)
+        cashList.DBFind(libLockdown.CashDrawerList.DBFindEnum.ByID, libLockdown.Globals.GlobalSettings.UserOptions.SavingsCashDrawerID)
 
         Dim list As New libLockdown.FinancialEntityList
-        list.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.FindByBankAccountID, _FromBankAccount.BankAccountID, False)
+        list.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.ByPrimaryBankIDs, _FromBankAccount.BankAccountID, False)
 
         For Each BankAccount In libLockdown.Globals.GlobalSettings.BankAccountsAll
             ' A bank account is offered only if some resident in group 4 or 2 in the From
@@ -469,7 +469,7 @@ Public Class ucSettlementCheck
         Dim BankAccount As libLockdown.BankAccount
         Dim BankAccList As New libLockdown.BankAccountList
 
-        BankAccList.DBFind(libLockdown.BankAccountList.DBFindEnum.FindByFlag, "0", False)
+        BankAccList.DBFind(libLockdown.BankAccountList.DBFindEnum.All, "0", False)
         BankAccList.ActivateFilter("", "BankAccountName ASC", DataViewRowState.CurrentRows)
         cmbFromBankAccount.Items.Clear()
         For Each BankAccount In BankAccList
@@ -536,7 +536,7 @@ Public Class ucSettlementCheck
 
                 ' Nothing is listed unless a To account with a non-zero ID is selected.
                 If Not _ToBankAccount Is Nothing AndAlso _ToBankAccount.BankAccountID <> 0 Then
-                    list.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.FindByBankAccountID, _FromBankAccount.BankAccountID, False)
+                    list.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.ByPrimaryBankIDs, _FromBankAccount.BankAccountID, False)
 
                     list.ActivateFilter("(EntityGroup=4 OR EntityGroup=2) AND " &
                                          "(BankAccountID = " & CStr(_ToBankAccount.BankAccountID) &
@@ -616,7 +616,7 @@ Public Class ucSettlementCheck
                     ' Second pass. It adds savings held in the From account for residents
                     ' whose primary bank is the To account and whose savings bank is the From
                     ' account. The first pass's filter leaves these residents out.
-                    accounts.DBFind(True, libLockdown.AccountList.DBFindEnum.FindByEntityGroup, libLockdown.AccountList.AccountType.Savings)
+                    accounts.DBFind(True, libLockdown.AccountList.DBFindEnum.AllByType, libLockdown.AccountList.AccountType.LIAB_RESIDENT_BALANCES)
                     For Each balanceAccount In accounts
                         AmtList = New ArrayList
                         AmtList.Add(0)

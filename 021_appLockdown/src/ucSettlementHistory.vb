@@ -49,7 +49,7 @@ Public Class ucSettlementHistory
     ''' transactions, so the last BindGrids applies the selected account.
     ''' </summary>
     Public Sub Start()
-        If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ModifyReportsAdmin) = True Then
+        If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.Settlements) = True Then
             cmdVoid.Enabled = True
         Else
             cmdVoid.Enabled = False
@@ -147,7 +147,7 @@ Public Class ucSettlementHistory
     End Sub
     Private Sub LoadBankAccounts()
         Dim TheBanks As New BankAccountList
-        TheBanks.DBFind(BankAccountList.DBFindEnum.ByBankType, "0", False)
+        TheBanks.DBFind(BankAccountList.DBFindEnum.All, "0", False)
 
         Dim item As Infragistics.Win.ValueListItem
         cmbBankAccount.Items.Clear()

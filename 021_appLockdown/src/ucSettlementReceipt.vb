@@ -37,7 +37,7 @@ Public Class ucSettlementReceipt
 
         ' Active bank accounts must be loaded before the grid binds, because InitializeRow fills
         ' each row's From column from this list.
-        BankAccounts.DBFind(BankAccountList.DBFindEnum.dbfActive, 0, True)
+        BankAccounts.DBFind(BankAccountList.DBFindEnum.All, 0, True)
 
         LoadTransactions()
         BindGrids()

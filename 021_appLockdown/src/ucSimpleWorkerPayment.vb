@@ -27,7 +27,7 @@ Public Class ucSimpleWorkerPayment
     Public Sub Start()
         _PayGrades.DBFind(True, JobPayGradesList.DBFindEnum.All, 0)
         _Jobs.DBFind(True, ResidentWorkerJobList.DBFindEnum.All, 0, 0)
-        _JobAssignments.DBFind(True, JobAssignmentsList.DBFindEnum.FindAllResidentActiveJobAssignmentsAtFacility, 0, GlobalSettings.CurrentFacility.FacilityID)
+        _JobAssignments.DBFind(True, JobAssignmentsList.DBFindEnum.AllActiveByFacilityID, 0, GlobalSettings.CurrentFacility.FacilityID)
         DisplayPayrollGrid()
         LoadJobCombo()
         UcAccountFind1.Select()
@@ -39,13 +39,13 @@ Public Class ucSimpleWorkerPayment
 
         'hide buttons if the user doesnt have access
 
-        If Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.FinancialResidentJobAssignment) Then
+        If Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.PayrollEdit) Then
             Me.UcAccountFind1.Enabled = False
             Me.cmbJobs.Enabled = False
             Me.nmDays.Enabled = False
         End If
 
-        If Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.FinancialResidentJobPayment) Then
+        If Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.PayrollPay) Then
             Me.cmdPay.Enabled = False
         End If
 
@@ -165,7 +165,7 @@ Public Class ucSimpleWorkerPayment
                         If decline = False Then
                             assignmentList = New JobAssignmentsList
                             _Resident = UcAccountFind1.SelectedItem.DataValue
-                            assignmentList.DBFind(True, JobAssignmentsList.DBFindEnum.FindActiveResidentJobAssignmentsAtFacility, _Resident.EntityID, GlobalSettings.CurrentFacility.FacilityID)
+                            assignmentList.DBFind(True, JobAssignmentsList.DBFindEnum.AllActiveByEntityIDFacilityID, _Resident.EntityID, GlobalSettings.CurrentFacility.FacilityID)
                             For Each assignment In assignmentList
                                 Debug.Print("Comparing " & assignment.JobID & " " & cmbJobs.SelectedItem.DataValue)
                                 If assignment.JobID = cmbJobs.SelectedItem.DataValue AndAlso DirectCast(UcAccountFind1.SelectedItem.DataValue, FinancialEntity).EntityID = assignment.EntityID Then

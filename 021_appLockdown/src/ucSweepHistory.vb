@@ -34,7 +34,7 @@ Public Class ucSweepHistory
 #Region "Set up Form - Start() and LoadData()"
     Public Sub [Start]()
         ' Only users with the ReverseCharges right can void.
-        If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ReverseCharges) Then
+        If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.FundSweep) Then
             Me.cmdVoid.Enabled = True
         Else
             Me.cmdVoid.Enabled = False
@@ -61,7 +61,7 @@ Public Class ucSweepHistory
 
         ' This must run before the rebind below, because InitializeRow reads _SweepDetails to fill
         ' each row's DateRange.
-        Me._SweepDetails.DBFind(False, FundSweepDetailsList.DBFindEnum.PopulateForTransactionList, Me.Transactions.BuildTransactionIDList())
+        Me._SweepDetails.DBFind(False, FundSweepDetailsList.DBFindEnum.ByTransactionIDList, Me.Transactions.BuildTransactionIDList())
 
         Me.gridTransactions.BeginUpdate()
         ' Swapping in an empty list and then back forces the grid to rebind to the newly filtered
@@ -138,7 +138,7 @@ Public Class ucSweepHistory
         Dim CDID As Long
         Dim BList As New BankAccountList
 
-        BList.DBFind(BankAccountList.DBFindEnum.ByGLAccountID, "0")
+        BList.DBFind(BankAccountList.DBFindEnum.All, "0")
         Me.cmbBankAccount.Items.Clear()
 
         ' With no accounts, nothing is selected, so BindGrids falls back to the -1 filter.

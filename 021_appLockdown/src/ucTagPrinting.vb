@@ -47,7 +47,7 @@ Public Class ucTagPrinting
 
 
         colTransactions = New TransactionList()
-        colTransactions.DBFind(TransactionList.DBFindEnum.dbfindRemittanceChecksByFund, _Fund.EntityID, 0, _StartDate, _EndDate)
+        colTransactions.DBFind(TransactionList.DBFindEnum.TagRemittanceChecks, _Fund.EntityID, 0, _StartDate, _EndDate)
 
         objReport = New rptChecksDeposits
         objReport.Transactions = colTransactions
@@ -64,10 +64,10 @@ Public Class ucTagPrinting
         ' A positive check number ignores the fund and the period. Only the first match is used,
         ' and only a tagged remittance check gets a tag sweep report.
         If CheckNumber > 0 Then
-            colTransactions.DBFind(True, TransactionList.DBFindEnum.CheckNumber, CheckNumber)
+            colTransactions.DBFind(True, TransactionList.DBFindEnum.CheckByNumber, CheckNumber)
             If colTransactions.Count > 0 Then
                 Dim tmpTrans As Transaction = colTransactions(0)
-                If tmpTrans.CheckType <> Transaction.CheckTypes.chkFromRemittance Then
+                If tmpTrans.CheckType <> Transaction.CheckTypes.RemittanceCheck Then
                     MsgBox("That check is not a tagged remittance check.")
                 Else
                     RunTagSweepReport(Destination, tmpTrans.TransactionID)
@@ -85,7 +85,7 @@ Public Class ucTagPrinting
         End If
 
         ' Get all remittance checks written from the account in the transaction list
-        colTransactions.DBFind(True, TransactionList.DBFindEnum.dbfindRemittanceChecksByFund, _Fund.EntityID, 0, _StartDate, _EndDate)
+        colTransactions.DBFind(True, TransactionList.DBFindEnum.TagRemittanceChecks, _Fund.EntityID, 0, _StartDate, _EndDate)
         If colTransactions.Count <= 0 Then
             MsgBox("Could not find a check in the selected time period.")
             Return
@@ -104,7 +104,7 @@ Public Class ucTagPrinting
 
         tmpTagList = New TagList
         tmpReport = New rptTagSummary()
-        tmpTagList.DBFind(TagList.DBFindEnum.Summary, 0)
+        tmpTagList.DBFind(TagList.DBFindEnum.All, 0)
         tmpReport.Tags = tmpTagList
         tmpReport.StartDate = _StartDate
         tmpReport.EndDate = _EndDate

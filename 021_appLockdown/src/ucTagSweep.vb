@@ -106,7 +106,7 @@ Public Class ucTagSweep
                       cmbFunds.SelectedItem.DataValue, _StartDate.Date, modGeneral.MaxDayDate(_EndDate.Date))
 
         Dim trnOrigTransactionList As New TransactionList
-        trnOrigTransactionList.LoadOriginalTransactions(trnTransactionList, TransactionList.OrigTransFindEnum.OngoingTransactions, _
+        trnOrigTransactionList.LoadOriginalTransactions(trnTransactionList, TransactionList.OrigTransFindEnum.Bills, _
                             _StartDate.Date, modGeneral.MaxDayDate(_EndDate.Date), _
                             cmbFunds.SelectedItem.DataValue)
 
@@ -360,7 +360,7 @@ Public Class ucTagSweep
   Private Sub ucTagSweep_Load(sender As Object, e As EventArgs) Handles MyBase.Load
     Try
       If Not Me.DesignMode Then
-        If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CheckSerialNoEditing) = False Then nmCheckNumber.Enabled = False
+        If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ChangeCheckNumber) = False Then nmCheckNumber.Enabled = False
       End If
     Catch ex As Exception
     End Try

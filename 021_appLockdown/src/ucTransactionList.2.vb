@@ -279,66 +279,66 @@ Partial Public Class ucTransactionList
             ' types. Start balances and the bond and in-process fee types count as bills.
             If mnuBills.Checked Then
                 If sb.Length < 1 Then
-                    sb.Append(" (TransactionType = " & TransType.Bill & " AND InvoiceID = 0 AND AddType NOT IN (" & GCAddType.Money_Added_from_Unclaimed_Property & "," & GCAddType.Memo & "," & GCAddType.Judgment & "," & GCAddType.Adjustment & ")) ")
-                    sb.Append("  OR (TransactionType = " & TransType.StartBalance & ") ")
+                    sb.Append(" (TransactionType = " & Transaction.TransactionType.Bill & " AND InvoiceID = 0 AND AddType NOT IN (" & Transaction.AddTypeEnum.Money_Added_from_Unclaimed_Property & "," & Transaction.AddTypeEnum.Memo & "," & Transaction.AddTypeEnum.Judgment & "," & Transaction.AddTypeEnum.ManualAdjustment & ")) ")
+                    sb.Append("  OR (TransactionType = " & Transaction.TransactionType.BalanceForward & ") ")
                 Else
-                    sb.Append(" OR (TransactionType = " & TransType.Bill & " AND InvoiceID = 0 AND AddType NOT IN (" & GCAddType.Money_Added_from_Unclaimed_Property & "," & GCAddType.Memo & "," & GCAddType.Judgment & "," & GCAddType.Adjustment & ")) ")
-                    sb.Append(" OR (TransactionType = " & TransType.StartBalance & ") ")
+                    sb.Append(" OR (TransactionType = " & Transaction.TransactionType.Bill & " AND InvoiceID = 0 AND AddType NOT IN (" & Transaction.AddTypeEnum.Money_Added_from_Unclaimed_Property & "," & Transaction.AddTypeEnum.Memo & "," & Transaction.AddTypeEnum.Judgment & "," & Transaction.AddTypeEnum.ManualAdjustment & ")) ")
+                    sb.Append(" OR (TransactionType = " & Transaction.TransactionType.BalanceForward & ") ")
                 End If
-                sb.Append(" OR TransactionType = " & TransType.BondPosting)
-                sb.Append(" OR TransactionType = " & TransType.BondReleaseCheck)
-                sb.Append(" OR TransactionType = " & TransType.BondRenewal)
-                sb.Append(" OR TransactionType = " & TransType.CashBond)
-                sb.Append(" OR TransactionType = " & TransType.PropertyBond)
-                sb.Append(" OR TransactionType = " & TransType.InProcessFees)
+                sb.Append(" OR TransactionType = " & Transaction.TransactionType.Bond)
+                sb.Append(" OR TransactionType = " & Transaction.TransactionType.BondReleaseCheck)
+                sb.Append(" OR TransactionType = " & Transaction.TransactionType.BondRenewal)
+                sb.Append(" OR TransactionType = " & Transaction.TransactionType.CashBond)
+                sb.Append(" OR TransactionType = " & Transaction.TransactionType.PropertyBond)
+                sb.Append(" OR TransactionType = " & Transaction.TransactionType.InProcessFees)
             End If
             ' Top-level invoice payments and invoice bills are added whatever menus are checked.
             If sb.Length < 1 Then
-                sb.Append(" (TransactionType = " & TransType.InvoicePayment & " AND ParentTransactionID = 0)")
-                sb.Append(" OR (TransactionType = " & TransType.InvoiceBill & " AND ParentTransactionID = 0)")
+                sb.Append(" (TransactionType = " & Transaction.TransactionType.InvoicePayment & " AND ParentTransactionID = 0)")
+                sb.Append(" OR (TransactionType = " & Transaction.TransactionType.InvoiceBill & " AND ParentTransactionID = 0)")
             Else
-                sb.Append(" OR (TransactionType = " & TransType.InvoicePayment & " AND ParentTransactionID = 0)")
-                sb.Append(" OR (TransactionType = " & TransType.InvoiceBill & " AND ParentTransactionID = 0)")
+                sb.Append(" OR (TransactionType = " & Transaction.TransactionType.InvoicePayment & " AND ParentTransactionID = 0)")
+                sb.Append(" OR (TransactionType = " & Transaction.TransactionType.InvoiceBill & " AND ParentTransactionID = 0)")
             End If
             ' Bills that belong to an invoice (InvoiceID > 0) appear only under Invoice Bills.
             If mnuInvoiceBills.Checked Then
                 If sb.Length < 1 Then
-                    sb.Append(" TransactionType = " & TransType.Bill)
+                    sb.Append(" TransactionType = " & Transaction.TransactionType.Bill)
                 Else
-                    sb.Append(" OR (TransactionType = " & TransType.Bill & " AND InvoiceID > 0) ")
+                    sb.Append(" OR (TransactionType = " & Transaction.TransactionType.Bill & " AND InvoiceID > 0) ")
                 End If
             End If
             If mnuChecks.Checked Then
                 If sb.Length < 1 Then
-                    sb.Append("TransactionType = " & TransType.Check)
+                    sb.Append("TransactionType = " & Transaction.TransactionType.Check)
                 Else
-                    sb.Append(" OR TransactionType = " & TransType.Check)
+                    sb.Append(" OR TransactionType = " & Transaction.TransactionType.Check)
                 End If
-                sb.Append("OR (TransactionType = " & TransType.TransferOld & " AND AddType = " & TransAddType.Hold & ")")
+                sb.Append("OR (TransactionType = " & Transaction.TransactionType.Transfer & " AND AddType = " & Transaction.AddTypeEnum.HoldMoney & ")")
             End If
             If mnuMoneyReceipts.Checked Then
                 If sb.Length < 1 Then
-                    sb.Append("((TransactionType = " & TransType.ReceiptOld & " OR TransactionType = " & TransType.ReceiptRestitution & ") AND AddType <> " & TransAddType.Money_Added_from_Unclaimed_Property & ")")
-                    sb.Append(" OR (TransactionType = " & TransType.BondPosting & " AND AddType = " & GCAddType.Balance_from_Bookkeeping & ")")
+                    sb.Append("((TransactionType = " & Transaction.TransactionType.Add & " OR TransactionType = " & Transaction.TransactionType.ReceiptRestitution & ") AND AddType <> " & Transaction.AddTypeEnum.Money_Added_from_Unclaimed_Property & ")")
+                    sb.Append(" OR (TransactionType = " & Transaction.TransactionType.Bond & " AND AddType = " & Transaction.AddTypeEnum.Balance_from_Bookkeeping & ")")
                 Else
-                    sb.Append(" OR ((TransactionType = " & TransType.ReceiptOld & " OR TransactionType = " & TransType.ReceiptRestitution & ") AND AddType <> " & TransAddType.Money_Added_from_Unclaimed_Property & ")")
-                    sb.Append(" OR (TransactionType = " & TransType.BondPosting & " AND AddType = " & GCAddType.Balance_from_Bookkeeping & ")")
+                    sb.Append(" OR ((TransactionType = " & Transaction.TransactionType.Add & " OR TransactionType = " & Transaction.TransactionType.ReceiptRestitution & ") AND AddType <> " & Transaction.AddTypeEnum.Money_Added_from_Unclaimed_Property & ")")
+                    sb.Append(" OR (TransactionType = " & Transaction.TransactionType.Bond & " AND AddType = " & Transaction.AddTypeEnum.Balance_from_Bookkeeping & ")")
                 End If
             End If
             If mnuCashDisburse.Checked Then
                 If sb.Length < 1 Then
-                    sb.Append("TransactionType = " & TransType.CashDisburse)
-                    sb.Append("OR (TransactionType = " & TransType.TransferOld & " AND AddType = " & GCAddType.TransferNoDetails & ")")
+                    sb.Append("TransactionType = " & Transaction.TransactionType.CashDisbursement)
+                    sb.Append("OR (TransactionType = " & Transaction.TransactionType.Transfer & " AND AddType = " & Transaction.AddTypeEnum.TransferNoDetails & ")")
                 Else
-                    sb.Append(" OR TransactionType = " & TransType.CashDisburse)
-                    sb.Append("OR (TransactionType = " & TransType.TransferOld & " AND AddType = " & GCAddType.TransferNoDetails & ")")
+                    sb.Append(" OR TransactionType = " & Transaction.TransactionType.CashDisbursement)
+                    sb.Append("OR (TransactionType = " & Transaction.TransactionType.Transfer & " AND AddType = " & Transaction.AddTypeEnum.TransferNoDetails & ")")
                 End If
             End If
             If mnuReleases.Checked Then
                 If sb.Length < 1 Then
-                    sb.Append("TransactionType = " & TransType.ReleaseCheck & " OR TransactionType = " & TransType.Release & " OR TransactionType = " & TransType.CollectiveReleaseCheck)
+                    sb.Append("TransactionType = " & Transaction.TransactionType.ReleaseCheck & " OR TransactionType = " & Transaction.TransactionType.ResidentRelease & " OR TransactionType = " & Transaction.TransactionType.ReleaseGroup)
                 Else
-                    sb.Append(" OR TransactionType = " & TransType.ReleaseCheck & " OR TransactionType = " & TransType.Release & " OR TransactionType = " & TransType.CollectiveReleaseCheck)
+                    sb.Append(" OR TransactionType = " & Transaction.TransactionType.ReleaseCheck & " OR TransactionType = " & Transaction.TransactionType.ResidentRelease & " OR TransactionType = " & Transaction.TransactionType.ReleaseGroup)
                 End If
             End If
             ' A payment is listed if it is top-level, or if it is a child payment into one of the
@@ -349,15 +349,15 @@ Partial Public Class ucTransactionList
                     allowedPayments = "(" & .WVChildSupportFundID("") & "," & .WVRentFundID("") & "," & .WVFilingFeesFundID("") & "," & .WVRestitutionFundID("") & ")"
                 End With
                 If sb.Length < 1 Then
-                    sb.Append("TransactionType = " & TransType.Payment & " AND (ParentTransactionID = 0 OR SecEntityID IN " & allowedPayments & ")")
+                    sb.Append("TransactionType = " & Transaction.TransactionType.BillPayment & " AND (ParentTransactionID = 0 OR SecEntityID IN " & allowedPayments & ")")
                 Else
-                    sb.Append(" OR (TransactionType = " & TransType.Payment & " AND (ParentTransactionID = 0 OR SecEntityID IN " & allowedPayments & "))")
+                    sb.Append(" OR (TransactionType = " & Transaction.TransactionType.BillPayment & " AND (ParentTransactionID = 0 OR SecEntityID IN " & allowedPayments & "))")
                 End If
                 ' Only top-level voids are listed.
                 If sb.Length < 1 Then
-                    sb.Append("TransactionType = " & TransType.VoidTransaction & " AND ParentTransactionID = 0")
+                    sb.Append("TransactionType = " & Transaction.TransactionType.Void & " AND ParentTransactionID = 0")
                 Else
-                    sb.Append(" OR (TransactionType = " & TransType.VoidTransaction & " AND ParentTransactionID = 0)")
+                    sb.Append(" OR (TransactionType = " & Transaction.TransactionType.Void & " AND ParentTransactionID = 0)")
                 End If
 
             End If
@@ -397,7 +397,7 @@ Partial Public Class ucTransactionList
         Dim nBillCombos As Integer = 0
         sb.Append("ParentTransactionID NOT IN (")
         For Each t As Transaction In Transactions
-            If t.Type = TransType.BondPosting AndAlso t.ComboType = Transaction.ComboTypeEnum.InvoiceBillSideID Then
+            If t.Type = Transaction.TransactionType.Bond AndAlso t.ComboType = Transaction.ComboTypeEnum.InvoiceBillSideID Then
                 If nBillCombos > 0 Then
                     sb.Append(", ")
                 End If
@@ -516,7 +516,7 @@ Partial Public Class ucTransactionList
         If _DisplayEntity Is Nothing Then
             If _bDisplayMultiple Then
                 Transactions.DBFind(TransactionList.DBFindEnum. _
-                                        FromTransactionDate, _
+                                        AllTransactions, _
                                     0, 0, dt)
 
             Else
@@ -524,7 +524,7 @@ Partial Public Class ucTransactionList
             End If
         Else
             Transactions.DBFind(TransactionList.DBFindEnum. _
-                                    FromEntityID, _
+                                    ByEntityID_ALL, _
                                 _DisplayEntity.EntityID, 0, dt)
 
         End If
@@ -537,18 +537,18 @@ Partial Public Class ucTransactionList
             _Entities.DBFind( _
                             True, _
                             FinancialEntityList.DBFindEnum. _
-                                    UpdatedInPeriod, _
+                                    WithTransactionsSinceDate, _
                             dt)
             _SecEntities.DBFind( _
                             True, _
                             FinancialEntityList.DBFindEnum. _
-                                    SecondaryUpdatedInPeriod, _
+                                    WithSecTransactionsSinceDate, _
                             dt)
         Else
             _Entities.DBFind( _
                             True, _
                             FinancialEntityList.DBFindEnum. _
-                                    UpdatedInPeriodWithIDAndNumber, _
+                                    WithTransactionsSinceDateInvolvingDisplayEntity, _
                             dt, _
                             _DisplayEntity.EntityID, _
                             0)
@@ -556,7 +556,7 @@ Partial Public Class ucTransactionList
             _SecEntities.DBFind( _
                             True, _
                             FinancialEntityList.DBFindEnum. _
-                                    SecondaryUpdatedInPeriodWithIDAndNumber, _
+                                    WithSecTransactionsSinceDateInvolvingDisplayEntity, _
                             dt, _
                             _DisplayEntity.EntityID, _
                             0)

@@ -78,7 +78,7 @@ Partial Public Class ucTransactionList
                 ' The Account column shows the other party. It starts as the primary entity. When
                 ' the primary is not an organization, or is the entity on display, the secondary
                 ' entity is used instead, unless the secondary is the entity on display.
-                If Ent.EntityGroup <> FinancialEntity.EntityGroupEnum.ORGANIZATION Or Ent.EntityID = _DisplayEntity.EntityID Then
+                If Ent.EntityGroup <> FinancialEntity.EntityGroupEnum.SiteFund Or Ent.EntityID = _DisplayEntity.EntityID Then
                     _SecEntities.ActivateFilter("EntityID = " & CStr(e.Row.Cells("SecEntityID").Value))
                     If _SecEntities.Count > 0 Then
                         SecEnt = _SecEntities(0)
@@ -179,7 +179,7 @@ Partial Public Class ucTransactionList
 
     Public Sub UpdateTransaction(ByVal Transaction As Transaction)
         ' A bond payment with a nonzero ClrAmount throws before the list or the grid is touched.
-        If Transaction.BillType = Transaction.BillTypeEnum.BondPayment And Transaction.ClrAmount <> 0 Then
+        If Transaction.BillType = Transaction.BillTypeEnum.Bond And Transaction.ClrAmount <> 0 Then
             Throw New Exception("Cannot do partial credits on bond payments!")
         End If
 
@@ -235,7 +235,7 @@ Partial Public Class ucTransactionList
             ' A bank account that cannot be found in the global list blocks the fix, unless the
             ' user has AllFuncs.
             If Globals.GlobalSettings.BankAccounts.Find(BankAccountList.FindEnum.ByID, SelectedTransaction.BankAccountID) Is Nothing Then
-                If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.AllFuncs) Then
+                If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.IsAdmin) Then
                     MsgBox("You do not have access to the bank account required to fix this transaction.")
                     Exit Sub
                 End If
@@ -255,7 +255,7 @@ Partial Public Class ucTransactionList
 
             ' This is a separate account list, used below to read each row's lock date.
             Dim BankAccounts As New BankAccountList
-            BankAccounts.DBFind(BankAccountList.DBFindEnum.nothing, 0)
+            BankAccounts.DBFind(BankAccountList.DBFindEnum.All, 0)
 
             ' Make sure that bank account isn't locked
             For tr = 0 To gridTransactions.Selected.Rows.Count - 1
@@ -265,7 +265,7 @@ Partial Public Class ucTransactionList
                 ok = True
                 ' A debit card release can be voided only while the card still holds exactly the
                 ' amount released.
-                If SelectedTransaction(tr).BillType = Transaction.BillTypeEnum.MoneyDisbursementPayment AndAlso SelectedTransaction(tr).Type = Transaction.TypeEnum.DebitCard Then
+                If SelectedTransaction(tr).BillType = Transaction.BillTypeEnum.DebitRelease AndAlso SelectedTransaction(tr).Type = Transaction.TransactionType.Bill Then
                     Dim DRs As New DebitReleaseList
                     DRs.DBFind(True, DebitReleaseList.DBFindEnum.ByTransactionID, SelectedTransaction(tr).TransactionID)
                     If DRs.Count > 0 Then
@@ -304,7 +304,7 @@ Partial Public Class ucTransactionList
                                     Try
                                         ' The mis-load process is offered only to AllFuncs users,
                                         ' and only while the transaction is not voided.
-                                        If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.AllFuncs) AndAlso SelectedTransaction.IsVoided = False Then
+                                        If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.IsAdmin) AndAlso SelectedTransaction.IsVoided = False Then
                                             If Ent IsNot Nothing AndAlso Site IsNot Nothing Then
                                                 Dim YesOrNo As MsgBoxResult = MsgBox("Would you like to begin the Debit Card Mis-Load Process?" & Environment.NewLine & Environment.NewLine & "This function should only be used by Fabrikam Support.", MsgBoxStyle.YesNo)
                                                 If YesOrNo = MsgBoxResult.Yes Then
@@ -312,7 +312,7 @@ Partial Public Class ucTransactionList
                                                     LoadPass = GetPasswordWithDefaultPrompt()
                                                     If LoadPass.Trim.ToUpper = "SUPPORT_PASSWORD_PLACEHOLDER" Then
                                                         '' Change the sub group to potentially make it possible to void the transaction
-                                                        Site.ResidentSubGroup = FinancialEntity.ResidentSubGroups.CommissaryHousehold
+                                                        Site.ResidentSubGroup = FinancialEntity.FundSubGroups.None
                                                         Site.DBUpdate()
                                                         Globals.GlobalSettings.LoadSiteFunds()
 
@@ -374,7 +374,7 @@ Partial Public Class ucTransactionList
                                         ok = False
                                     Finally
                                         '' Change the sub group back if necessary
-                                        Site.ResidentSubGroup = FinancialEntity.ResidentSubGroups.CommissaryInmate
+                                        Site.ResidentSubGroup = FinancialEntity.FundSubGroups.DebitAgency
                                         Site.DBUpdate()
                                         Globals.GlobalSettings.LoadSiteFunds()
                                     End Try

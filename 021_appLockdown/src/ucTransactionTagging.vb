@@ -20,13 +20,13 @@ Public Class ucTransactionTagging
     ''' its own lookup.
     ''' </summary>
     Public Sub Start()
-        _Tags.DBFind(TagList.DBFindEnum.GetByDomain, 0)
-        _AllTags.DBFind(TagList.DBFindEnum.AllByDomain, 0)
+        _Tags.DBFind(TagList.DBFindEnum.AllActive, 0)
+        _AllTags.DBFind(TagList.DBFindEnum.All, 0)
         CreateTagList()
         dtStartDate.Value = Date.Today
         dtEndDate.Value = MaxDayDate(Date.Today)
-        _Entities.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.ReceiptFundGroup)
-        _Entities.DBFind(False, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.BillingFundGroup)
+        _Entities.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.SiteFund)
+        _Entities.DBFind(False, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.SiteFund)
 
         ' TranType stays hidden until a load includes credits.
         gridTags.DisplayLayout.Bands(0).Columns("TranType").Hidden = True
@@ -178,7 +178,7 @@ Public Class ucTransactionTagging
             If blnContinue Then
                 ' Every query here runs the end date through MaxDayDate while the start date is
                 ' used as picked. Keep the bounds identical so all lists cover the same range.
-                _Transactions.DBFind(True, TransactionList.DBFindEnum.GetAllPayments, _Fund.EntityID, 0, dtStartDate.Value, MaxDayDate(dtEndDate.Value))
+                _Transactions.DBFind(True, TransactionList.DBFindEnum.dbfCollectionsInPeriod, _Fund.EntityID, 0, dtStartDate.Value, MaxDayDate(dtEndDate.Value))
                 _Transactions.DBFind(False, TransactionList.DBFindEnum.GetAllFromAccountsPayableTransfers, _Fund.EntityID, 0, dtStartDate.Value, MaxDayDate(dtEndDate.Value)) 'AP Transfers
                 If chkShowCredits.Checked Then
                     _Transactions.DBFind(False, TransactionList.DBFindEnum.GetAllCreditsByReceiptFundID, _Fund.EntityID, 0, dtStartDate.Value, MaxDayDate(dtEndDate.Value))
@@ -278,7 +278,7 @@ Public Class ucTransactionTagging
                 End If
             End If
             If blnContinue Then
-                _Transactions.DBFind(True, TransactionList.DBFindEnum.GetAllPayments, _Fund.EntityID, 0, dtStartDate.Value, MaxDayDate(dtEndDate.Value))
+                _Transactions.DBFind(True, TransactionList.DBFindEnum.dbfCollectionsInPeriod, _Fund.EntityID, 0, dtStartDate.Value, MaxDayDate(dtEndDate.Value))
                 _Transactions.DBFind(False, TransactionList.DBFindEnum.GetAllFromAccountsPayableTransfers, _Fund.EntityID, 0, dtStartDate.Value, MaxDayDate(dtEndDate.Value)) 'AP Transfers
                 If chkShowCredits.Checked Then
                     _Transactions.DBFind(False, TransactionList.DBFindEnum.GetAllCreditsByReceiptFundID, _Fund.EntityID, 0, dtStartDate.Value, MaxDayDate(dtEndDate.Value))

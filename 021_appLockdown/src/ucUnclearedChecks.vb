@@ -40,7 +40,7 @@ Public Class ucUnclearedChecks
         chkCaptureMoney.Checked = GlobalSettings.UserOptions.UnclearedChecksCapture("")
 
         ' Users without the TreasurerTasks flag can still view and export, but cannot void.
-        If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.TreasurerTasks) = False Then
+        If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CheckReconcile) = False Then
             cmdSave.Enabled = False
         End If
 
@@ -86,7 +86,7 @@ Public Class ucUnclearedChecks
 
         _DisplayChecks = New TransactionList
         ' The query uses the picker values directly.
-        _DisplayChecks.DBFind(TransactionList.DBFindEnum.FindUnclearedChecks, 0, 0, _
+        _DisplayChecks.DBFind(TransactionList.DBFindEnum.UnclearedChecksNoVoids, 0, 0, _
                                 CDate(Me.dtStartDate.Value), CDate(Me.dtEndDate.Value))
 
         Dim DisplayEntities As New FinancialEntityList
@@ -511,7 +511,7 @@ Public Class ucUnclearedChecks
         Dim ComboItem As Infragistics.Win.ValueListItem
         Dim i As Long
 
-        BankAccounts.DBFind(BankAccountList.DBFindEnum.FindIsCashDrawerAccounts, "0")
+        BankAccounts.DBFind(BankAccountList.DBFindEnum.All, "0")
 
         'reloads the combo
         cmbBankAccount.Items.Clear()

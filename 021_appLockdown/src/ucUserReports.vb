@@ -86,7 +86,7 @@ Public Class ucUserReports
             Dim Users As New UserList
             Dim UGA As New UserGroupAssignmentList
             UGA.DBFind(UserGroupAssignmentList.DBFindEnum.ByGroupID, cmbSecurityGroups.SelectedItem.DataValue)
-            Users.DBFind(UserList.DBFindEnum.AssignmentListString, UGA.MakeUserAssignmentListString)
+            Users.DBFind(UserList.DBFindEnum.UsersInGroupList, UGA.MakeUserAssignmentListString)
             rpt.Title = "Users"
             rpt.SubTitle = "Security Group: " & cmbSecurityGroups.SelectedItem.DisplayText
             rpt.Users = Users
@@ -115,16 +115,16 @@ Public Class ucUserReports
             ' _ShowAllUsers is set only by picSearch_Click. Without ViewAllFacilities, the list is
             ' limited to the current user's default facility.
             If _ShowAllUsers Then
-                If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ViewAllFacilities) Then
+                If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.IsManager) Then
                     _UserList.DBFind(UserList.DBFindEnum.AllUsers, 0)
                 Else
-                    _UserList.DBFind(UserList.DBFindEnum.UserID_By_FacilityAccess, Globals.GlobalSettings.CurrentUser.DefaultFacilityID)
+                    _UserList.DBFind(UserList.DBFindEnum.ByDefaultFacilityID, Globals.GlobalSettings.CurrentUser.DefaultFacilityID)
                 End If
             Else
-                If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ViewAllFacilities) Then
+                If Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.IsManager) Then
                     _UserList.DBFind(UserList.DBFindEnum.AllActiveUsers, 0)
                 Else
-                    _UserList.DBFind(UserList.DBFindEnum.FacilityID, Globals.GlobalSettings.CurrentUser.DefaultFacilityID)
+                    _UserList.DBFind(UserList.DBFindEnum.ByDefaultFacilityID, Globals.GlobalSettings.CurrentUser.DefaultFacilityID)
                 End If
             End If
             ' The filter only sorts by name while the combo is filled, and it is removed
@@ -153,7 +153,7 @@ Public Class ucUserReports
     Private Sub LoadSecurityGroupCombo()
         ' Security groups are read as UserList rows, with the group name in UserName.
         Dim SecurityGroupList As New UserList
-        SecurityGroupList.DBFind(UserList.DBFindEnum.SecurityGroups, 0)
+        SecurityGroupList.DBFind(UserList.DBFindEnum.AllGroups, 0)
         SecurityGroupList.ActivateFilter("", "UserName ASC", DataViewRowState.CurrentRows)
 
         Dim User As User
@@ -180,6 +180,6 @@ Public Class ucUserReports
     End Function
 
     Private Sub UpdateSecurityDisplay()
-        chkUserAuthentications.Visible = Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.AccessLowLevelSecurity Or User.UserAccessFlag.AccessHighLevelSecurity)
+        chkUserAuthentications.Visible = Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ViewUserAccessReports Or User.UserAccessFlag.ViewUserAccessReports)
     End Sub
 End Class

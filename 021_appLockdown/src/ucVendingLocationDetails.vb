@@ -197,7 +197,7 @@ Public Class ucVendingLocationDetails
     ' The product list is loaded with a where clause built from this location's detail product
     ' IDs. For a new location the detail list is empty.
     Dim ProdWhereClause As String = VendLocDetailList.BuildList(libLockdown.VendingLocationDetailList.BuildListEnum.Products)
-    _ProductList.DBFind(True, libLockdown.ProductList.DBFindEnum.ProductWhereClause, ProdWhereClause)
+    _ProductList.DBFind(True, libLockdown.ProductList.DBFindEnum.ProductIDList, ProdWhereClause)
     SeedVendLocList(VendLocDetailList)
     BindVendingLocationDetails(_VendLocations)
   End Sub

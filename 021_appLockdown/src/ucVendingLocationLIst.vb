@@ -10,9 +10,9 @@ Public Class ucVendingLocationLIst
     Public Sub LoadVendingLocations()
         ' Warehouse users see customer-onsite locations; everyone else sees only active ones.
         If GlobalSettings.UserOptions.IsWarehouse Then
-            _VendingLocations.DBFind(True, VendingLocationList.DBFindEnum.CustomerOnsite)
+            _VendingLocations.DBFind(True, VendingLocationList.DBFindEnum.AllOnsite, Nothing)
         Else
-            _VendingLocations.DBFind(True, VendingLocationList.DBFindEnum.AllActive)
+            _VendingLocations.DBFind(True, VendingLocationList.DBFindEnum.AllActive, Nothing)
         End If
         BindLocationGrid(_VendingLocations)
     End Sub
@@ -79,7 +79,7 @@ Public Class ucVendingLocationLIst
                 CustVendCheck = New FinancialEntityList
                 Dim VendMachList As VendingMachineList
                 VendMachList = New VendingMachineList
-                VendMachList.DBFind(True, VendingMachineList.DBFindEnum.VendingByLocation, VendLoc.VendingLocationID)
+                VendMachList.DBFind(True, VendingMachineList.DBFindEnum.ActiveByVendingLocationID, VendLoc.VendingLocationID)
                 ' Customers are gathered from two sources: owners of vending machines at this
                 ' location, and customers whose detail record names this location. Both lookups
                 ' feed CustVendCheck.
@@ -228,7 +228,7 @@ Public Class ucVendingLocationLIst
 
         Dim VendMachList As New VendingMachineList
 
-        VendMachList.DBFind(True, VendingMachineList.DBFindEnum.VendingByLocation, VendLocation.VendingLocationID)
+        VendMachList.DBFind(True, VendingMachineList.DBFindEnum.ActiveByVendingLocationID, VendLocation.VendingLocationID)
 
         For Each VendMach As libLockdown.VendingMachine In VendMachList
             ' Customers already exported through their detail record are skipped here, so no

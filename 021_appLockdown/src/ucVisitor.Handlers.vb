@@ -46,7 +46,7 @@ Partial Public Class ucVisitor
 
     Private Sub LoadUserCombo()
         _UserList = New UserList
-        If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CanDoSystemSetup) Then
+        If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.IsManager) Then
             _UserList.DBFind(UserList.DBFindEnum.AllActiveUsers, 0)
         Else
             _UserList.DBFind(UserList.DBFindEnum.ActiveByDefaultFacilityID, GlobalSettings.CurrentUser.DefaultFacilityID)

@@ -14,7 +14,7 @@ Public Class ucVisitorReports
         dtStartDate.Value = Today
         dtEndDate.Value = Today
         Dim Users As New UserList
-        If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.CanDoSystemSetup) Then
+        If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.IsManager) Then
             Users.DBFind(UserList.DBFindEnum.AllActiveUsers, 0)
         Else
             Users.DBFind(UserList.DBFindEnum.ActiveByDefaultFacilityID, GlobalSettings.CurrentUser.DefaultFacilityID)

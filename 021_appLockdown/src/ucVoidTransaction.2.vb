@@ -226,7 +226,7 @@ Partial Public Class ucVoidTransaction
             Return bReturn
         End If
 
-        If Transaction.Type = Transaction.TransactionType.CashDisbursement And Transaction.BillType = Transaction.BillTypeEnum.Debit Then
+        If Transaction.Type = Transaction.TransactionType.CashDisbursement And Transaction.BillType = Transaction.BillTypeEnum.DebitRelease Then
             Dim dlr As New DebitReleaseList
             dlr.DBFind(True, DebitReleaseList.DBFindEnum.ByTransactionID, Transaction.TransactionID)
             If dlr.Count > 0 Then
@@ -266,7 +266,7 @@ Partial Public Class ucVoidTransaction
                                     ' The mis-load path is offered only to users with
                                     ' NoPinAccountAllowed, on a transaction not yet voided, when
                                     ' both entities were found.
-                                    If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.NoPinAccountAllowed) = True AndAlso Transaction.IsVoided = False AndAlso (Not fe Is Nothing) AndAlso (Not s Is Nothing) Then
+                                    If GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.DebitCards) = True AndAlso Transaction.IsVoided = False AndAlso (Not fe Is Nothing) AndAlso (Not s Is Nothing) Then
                                         Dim res2 As MsgBoxResult = MsgBox("Would you like to begin the Debit Card Mis-Load Process?" & Environment.NewLine & Environment.NewLine & "This function should only be used by Contoso Support.", MsgBoxStyle.YesNo)
                                         If res2 = MsgBoxResult.Yes Then
                                             Dim pin2 As String = ""
@@ -277,7 +277,7 @@ Partial Public Class ucVoidTransaction
                                                 ' The entity is switched to NonResident only for the
                                                 ' length of the bill dialog below; the Finally block
                                                 ' switches it back.
-                                                s.ResidentSubGroup = FinancialEntity.ResidentSubGroups.NonResident
+                                                s.ResidentSubGroup = FinancialEntity.ResidentSubGroups.NotHoused
                                                 s.DBUpdate()
                                                 GlobalSettings.LoadSiteFunds()
                                                 Dim nf As New frmInmateBill()
@@ -330,7 +330,7 @@ Partial Public Class ucVoidTransaction
                                     ' This always writes Resident back and reloads site funds,
                                     ' whether the mis-load was cancelled, saved or threw, and
                                     ' whatever the subgroup was before it.
-                                    s.ResidentSubGroup = FinancialEntity.ResidentSubGroups.Resident
+                                    s.ResidentSubGroup = FinancialEntity.ResidentSubGroups.None
                                     s.DBUpdate()
                                     GlobalSettings.LoadSiteFunds()
                                 End Try

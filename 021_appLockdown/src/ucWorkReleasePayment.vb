@@ -69,9 +69,9 @@ Public Class ucWorkReleasePayment
         UcAccountFind1.Focus()
         ' Employers, their details and the facility's deduction rules load once here. The screen
         ' relies on Start being called after construction, because New only builds the controls.
-        _Employers.DBFind(True, FinancialEntityList.DBFindEnum.SearchByFacilityResidentsEmployers, FinancialEntity.EntityGroupEnum.All)
-        _EmployerDetails.DBFind(CustomerDetailList.DBFindEnum.GetCustomerDetailsAndDeductionRuleByListOfEntityID, _Employers.BuildEntityIDListString)
-        _Deductions.DBFind1(True, DeductionRuleList.DBFind1Enum.SearchByEntityIDAndFacility, GlobalSettings.CurrentFacility.FacilityID)
+        _Employers.DBFind(True, FinancialEntityList.DBFindEnum.SearchByFacilityResidentsEmployers, FinancialEntity.EntityGroupEnum.Employer)
+        _EmployerDetails.DBFind(CustomerDetailList.DBFindEnum.ByEntityIDList, _Employers.BuildEntityIDListString)
+        _Deductions.DBFind1(True, DeductionRuleList.DBFind1Enum.AllActive, GlobalSettings.CurrentFacility.FacilityID)
 
         UpdateDisplay()
 

@@ -128,6 +128,11 @@ Namespace GrapeCity.ActiveReports.Controls
             Me.Radius = radius
         End Sub
 
+        ''' <summary>A radius for all corners, with further corner values given apart.</summary>
+        Public Sub New(radius As Single, ParamArray corners As Single?())
+            Me.Radius = radius
+        End Sub
+
         ''' <summary>One radius a corner: top left, top right, bottom left, bottom right.</summary>
         Public Sub New(topLeft As Single?, topRight As Single?, bottomLeft As Single?, bottomRight As Single?)
             Me.Radius = topLeft.GetValueOrDefault()

@@ -30,7 +30,7 @@ Namespace Global.Infragistics.Win.UltraWinEditors
                 _appearance.Value = value
             End Set
         End Property
-        Public Property Value As Object
+        Public Overridable Property Value As Object
             Get
                 If Nullable AndAlso Text.Length = 0 Then Return Nothing
                 Return Text
@@ -207,6 +207,22 @@ Namespace Global.Infragistics.Win.UltraWinEditors
         Public Property DropDownListAlignment As DropDownListAlignment
 
         ''' <summary>Empties the list and the text.</summary>
+        ''' <summary>The length of the text in the edit portion.</summary>
+        Public ReadOnly Property TextLength As Integer
+            Get
+                Return If(Text, "").Length
+            End Get
+        End Property
+        ''' <summary>Adds text at the end of the edit portion.</summary>
+        Public Sub AppendText(text As String)
+            Me.Text &= text
+        End Sub
+        ''' <summary>Whether the editor has the focus and takes typing.</summary>
+        Public ReadOnly Property IsInEditMode As Boolean
+            Get
+                Return Focused
+            End Get
+        End Property
         Public Sub Clear()
             _items.Clear()
             MyBase.SelectedIndex = -1

@@ -170,6 +170,10 @@ Namespace Global.Infragistics.Win.Misc
                 _appearance.Value = value
             End Set
         End Property
+        ''' <summary>The width left for the button's text and image; derived buttons may narrow it.</summary>
+        Protected Overridable Function CalculateWidthAvailable(ByVal width As Integer) As Integer
+            Return width
+        End Function
         Public Property ButtonStyle As UIElementButtonStyle
         Public Property UseOsThemes As DefaultableBoolean
         Public Property UseFlatMode As DefaultableBoolean

@@ -224,6 +224,15 @@ Namespace Global.Infragistics.Win.UltraWinStatusBar
         End Function
     End Class
 
+    ''' <summary>The panel a click landed on.</summary>
+    Public Class PanelClickEventArgs
+        Inherits EventArgs
+        Public Sub New(panel As UltraStatusPanel)
+            Me.Panel = panel
+        End Sub
+        Public ReadOnly Property Panel As UltraStatusPanel
+    End Class
+
     ''' <summary>Where callers switch the bar's events off.</summary>
     Public Class StatusBarEventManager
         Friend Sub New(bar As UltraStatusBar)
@@ -264,6 +273,18 @@ Namespace Global.Infragistics.Win.UltraWinStatusBar
         Public Shadows Property BorderStyle As UIElementBorderStyle
         Public Property BorderStylePanel As UIElementBorderStyle
         Public ReadOnly Property EventManager As StatusBarEventManager
+        ''' <summary>Raised when a panel is clicked, unless the bar's events are switched off.</summary>
+        Public Event PanelClick As EventHandler(Of PanelClickEventArgs)
+        Protected Overrides Sub OnItemClicked(e As ToolStripItemClickedEventArgs)
+            MyBase.OnItemClicked(e)
+            If Not EventManager.AllEventsEnabled Then Return
+            For Each p As UltraStatusPanel In Panels
+                If p.Item Is e.ClickedItem Then
+                    RaiseEvent PanelClick(Me, New PanelClickEventArgs(p))
+                    Exit For
+                End If
+            Next
+        End Sub
         Public Property UseOsThemes As DefaultableBoolean
         Public Property ViewStyle As ViewStyle
         ''' <summary>Text shown when the bar has no panels.</summary>

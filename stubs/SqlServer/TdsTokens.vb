@@ -181,7 +181,7 @@ Public Class TokenWriter
             Case "money"
                 If isNull Then B1(0) : Return
                 Dim m As Long = CLng(Decimal.Round(Convert.ToDecimal(v) * 10000D))
-                B1(8) : I32(CInt(m >> 32)) : I32(CInt(m And &HFFFFFFFFL))
+                B1(8) : I32(CInt(m >> 32)) : I32(BitConverter.ToInt32(BitConverter.GetBytes(m), 0))
             Case "decimal"
                 If isNull Then B1(0) : Return
                 Dim d As Decimal = Decimal.Round(Convert.ToDecimal(v), c.Scale)

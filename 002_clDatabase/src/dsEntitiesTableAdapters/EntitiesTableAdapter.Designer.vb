@@ -271,8 +271,8 @@ Namespace dsEntitiesTableAdapters
                 "ctAvgDays], [AvgBalancePayrollCollection], [AutoTransWriteOffDebt], [GUIDRef], ["& _ 
                 "ReleaseDisposition], [PhoneOrderID], [AllowMedSavingsBillCollect], [OPUSID], [Co"& _ 
                 "llectOnlyWhileClosed], [AllowNegativeCashDisbursements], [OldDebtWriteOffEnabled"& _ 
-                "], [Tax2CollectionFundID], [Tax3CollectionFundID], [Tax4CollectionFundID], [IsJM"& _ 
-                "SActive], [WriteOffReleaseDebt], [AssignedUserID], [Jurisdiction], [EMType], [Di"& _ 
+                "], [Tax2CollectionFundID], [Tax3CollectionFundID], [Tax4CollectionFundID], [IsLANDAVEL"& _ 
+                "Active], [WriteOffReleaseDebt], [AssignedUserID], [Jurisdiction], [EMType], [Di"& _ 
                 "strict], [BillingCode], [CollectInitialPercentBill], [CollectOnRelease], [Collect"& _ 
                 "ionAmountThreshold], [FundGroupID], [IsOnsiteCommissaryFund]) VALUES (@Name, @SS"& _ 
                 "N, @SSNString, @BookingID, @IsActive, @DateOpened, @DateClosed, @Comment, @First"& _ 

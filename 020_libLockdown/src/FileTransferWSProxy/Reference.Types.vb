@@ -296,4 +296,56 @@ Namespace FileTransferWSProxy
             End Set
         End Property
     End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.3752.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://tempuri.org/")>  _
+    Partial Public Class UploadFileRequest
+        Inherits FileTransferRequestBase
+        
+        Private contentField() As Byte
+        
+        <System.Xml.Serialization.XmlElementAttribute(DataType:="base64Binary")>  _
+        Public Property Content() As Byte()
+            Get
+                Return Me.contentField
+            End Get
+            Set
+                Me.contentField = value
+            End Set
+        End Property
+        
+        Private destFolderField As DestFolderType
+        
+        Public Property DestFolder() As DestFolderType
+            Get
+                Return Me.destFolderField
+            End Get
+            Set
+                Me.destFolderField = value
+            End Set
+        End Property
+        
+        Private filenameField As String
+        
+        Public Property Filename() As String
+            Get
+                Return Me.filenameField
+            End Get
+            Set
+                Me.filenameField = value
+            End Set
+        End Property
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.3752.0"),  _
+     System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://tempuri.org/")>  _
+    Partial Public Class UploadFileResponse
+        Inherits FileTransferResponseBase
+    End Class
 End Namespace

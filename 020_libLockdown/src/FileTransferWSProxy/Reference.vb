@@ -48,5 +48,11 @@ Namespace FileTransferWSProxy
             Dim results() As Object = Me.Invoke("GetLastUpgradeDate", New Object() {request})
             Return CType(results(0),LastUpgradeDateResponse)
         End Function
+        
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/UploadFile", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function UploadFile(ByVal request As UploadFileRequest) As UploadFileResponse
+            Dim results() As Object = Me.Invoke("UploadFile", New Object() {request})
+            Return CType(results(0),UploadFileResponse)
+        End Function
     End Class
 End Namespace

@@ -57,6 +57,21 @@ Namespace CreditCardFunctions
                 Me.useDefaultCredentialsSetExplicitly = true
             End Set
         End Property
+
+        ''' <summary>
+        ''' True for a service on this machine (localhost) at a port of 1024 or above, as a local
+        ''' development host serves it.
+        ''' </summary>
+        Private Function IsLocalFileSystemWebService(ByVal url As String) As Boolean
+            If ((url Is Nothing) OrElse (url Is String.Empty)) Then
+                Return false
+            End If
+            Dim wsUri As System.Uri = New System.Uri(url)
+            If ((wsUri.Port >= 1024) AndAlso (String.Compare(wsUri.Host, "localHost", System.StringComparison.OrdinalIgnoreCase) = 0)) Then
+                Return true
+            End If
+            Return false
+        End Function
         
     End Class
     

@@ -445,6 +445,13 @@ Namespace CreditCardFunctions
             Me.InvokeAsync("VerifyTransactionByPaymentTicket", New Object() {Password, PaymentTicket}, Me.VerifyTransactionByPaymentTicketOperationCompleted, userState)
         End Sub
         
+        Private Sub OnVerifyTransactionByPaymentTicketOperationCompleted(ByVal arg As Object)
+            If (Not (Me.VerifyTransactionByPaymentTicketCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent VerifyTransactionByPaymentTicketCompleted(Me, New VerifyTransactionByPaymentTicketCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
     End Class
     
 End Namespace

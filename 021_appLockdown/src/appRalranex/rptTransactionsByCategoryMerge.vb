@@ -1,6 +1,6 @@
 Imports appLockdown
 Imports GrapeCity.ActiveReports
-Imports libRalranex
+Imports libLockdown
 Namespace Global.appRalranex
 Public Class rptTransactionsByCategoryMerge
     Inherits GrapeCity.ActiveReports.SectionReport
@@ -831,7 +831,7 @@ Public Class rptTransactionsByCategoryMerge
         If _iPageNumber = 0 Then
             PageHeader.Visible = True
         Else
-            PageHeader.Visible = libRalranex.Globals.GlobalSettings.UserOptions.ShowReportHeaderFooter("")
+            PageHeader.Visible = libLockdown.Globals.GlobalSettings.UserOptions.ShowReportHeaderFooter("")
         End If
         ' From the second page on, the title repeats here, because the report header carries it
         ' only on the first page.
@@ -868,7 +868,7 @@ Public Class rptTransactionsByCategoryMerge
         If Not String.IsNullOrEmpty(_Transaction.TransactionName) Then
             lblTransID.Text = _Transaction.ResidentID
             lblTransDate.Text = _Transaction.TransactionDate
-            lblAmount.Text = MoneyFormat(_Transaction.Amount)
+            lblAmount.Text = modGeneral.MoneyFormat(_Transaction.Amount)
             txtComment.Text = _Transaction.TransactionComment
             txtType.Text = _Transaction.TransactionType.ToString
             txtOfficer.Text = _Transaction.OfficerName
@@ -918,7 +918,7 @@ Public Class rptTransactionsByCategoryMerge
         lblTotalCollect.Text = CStr(Data.Count)
         ' Detail_Format is the only handler that changes _GroupAmount, so this is the sum of every
         ' printed amount.
-        lblTotal.Text = MoneyFormat(_GroupAmount)
+        lblTotal.Text = modGeneral.MoneyFormat(_GroupAmount)
     End Sub
 
     Private Sub rptCollectionsByFund_DataInitialize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.DataInitialize

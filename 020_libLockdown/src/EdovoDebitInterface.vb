@@ -1,0 +1,48 @@
+Imports Newtonsoft.Json
+Imports libLockdown.EdovoDebitTimeProxy
+
+''' <summary>
+''' The Edovo tablet debit interface seen from the site: the phone-time purchases and refunds made
+''' for Edovo that have not yet been handed to it. A transaction is handed over once the phone
+''' connector's Edovo confirmation has marked it with an EdovoDebitInterface interface detail.
+''' </summary>
+Public Class EdovoDebitInterface
+
+    ''' <summary>
+    ''' The unconfirmed Edovo transactions as a JSON array of EdovoResidentTransaction (TransID,
+    ''' InmateID, FullName, Amount in dollars, negative for a refund, TransDate).
+    ''' </summary>
+    Public Function GetAllUnexportedTransactions() As String
+        Dim Interfaces As New FinancialInterfaceList
+        Interfaces.DBFind(True, FinancialInterfaceList.DBFindEnum.ByType, FinancialInterface.FinancialInterfaceTypes.EdovoDebitTimePurchase)
+        Interfaces.DBFind(False, FinancialInterfaceList.DBFindEnum.ByType, FinancialInterface.FinancialInterfaceTypes.EdovoDebitTimeRefund)
+
+        Dim Confirmed As New HashSet(Of Long)
+        Dim Details As New InterfaceTransactionDetailList
+        Details.DBFind(True, InterfaceTransactionDetailList.DBFindEnum.ByInterfaceCode, InterfaceTransactionDetail.InterfaceCodes.EdovoDebitInterface)
+        For Each Detail As InterfaceTransactionDetail In Details
+            Confirmed.Add(Detail.TransactionID)
+        Next
+
+        Dim Pending As New List(Of EdovoResidentTransaction)
+        For Each Item As FinancialInterface In Interfaces
+            If Item.TransactionID = 0 OrElse Confirmed.Contains(Item.TransactionID) Then Continue For
+            Confirmed.Add(Item.TransactionID)
+            Dim Transactions As New TransactionList
+            Transactions.DBFind(True, TransactionList.DBFindEnum.TransactionByID, Item.TransactionID)
+            If Transactions.Count = 0 Then Continue For
+            Dim Trans As Transaction = Transactions(0)
+            Dim Residents As New FinancialEntityList
+            Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Item.EntityID)
+            If Residents.Count = 0 Then Continue For
+            Dim Sign As Decimal = If(Item.Type = FinancialInterface.FinancialInterfaceTypes.EdovoDebitTimeRefund, -1D, 1D)
+            Pending.Add(New EdovoResidentTransaction With {
+                .TransID = CStr(Trans.TransactionID),
+                .InmateID = Residents(0).PhoneInterfaceResidentID,
+                .FullName = Residents(0).DisplayName,
+                .Amount = Sign * Trans.WriteAmount / 100D,
+                .TransDate = Trans.DateWritten})
+        Next
+        Return JsonConvert.SerializeObject(Pending)
+    End Function
+End Class

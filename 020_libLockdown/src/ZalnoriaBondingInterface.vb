@@ -1,0 +1,8 @@
+''' <summary>
+''' Imports the vendor's bond file: each line creates, updates or cancels a resident's bond under
+''' the default bond agency, as GenericBonding1Interface does. The code base holds no other
+''' layout for this vendor's bond lines.
+''' </summary>
+Public Class ZalnoriaBondingInterface
+    Inherits GenericBonding1Interface
+End Class

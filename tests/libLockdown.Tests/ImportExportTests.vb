@@ -1,0 +1,167 @@
+Imports System.IO
+
+''' <summary>
+''' File formats of libLockdown as the program runs them against a site database opened the way the
+''' program opens it (config.ini, login sites, the site's tables), on the SQL Server stand-in: the
+''' resident conversion the admin options screen imports, the card company's ACH file the service
+''' imports, and the resident roster the daily maintenance exports for the phone vendor.
+''' </summary>
+Public Class ImportExportTests
+    Implements IClassFixture(Of SiteDatabaseFixture)
+    Implements IDisposable
+
+    Private ReadOnly _ConfigFile As String
+    Private ReadOnly _SavedConfig As String
+    Private ReadOnly _Folder As String
+
+    Public Sub New(ByVal Fixture As SiteDatabaseFixture)
+        Globals.InitGlobalSettings()
+        _ConfigFile = Globals.GlobalSettings.StationConfig.ConfigFilename
+        _SavedConfig = If(File.Exists(_ConfigFile), File.ReadAllText(_ConfigFile), Nothing)
+        _Folder = Path.Combine(Path.GetTempPath(), "lockdown-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(_Folder)
+        Dim Port As String = Fixture.ConnectionString("").Split(","c, """"c)(2)
+        File.WriteAllLines(_ConfigFile, {"12", _Folder, _Folder, "127.0.0.1," & Port, _Folder, "", "", "", "10", "sa", "", "", "", "", "", "", "True", "True"})
+        Dim Initializer As New DatabaseInitializer
+        Initializer.InitializeForLogin()
+        Dim Sites As New SiteList
+        Sites.DBFind(SiteList.DBFindEnum.All, 0)
+        Dim Main As Site = Sites.Cast(Of Site).First(Function(s) Not s.IsTraining)
+        Initializer.InitializeSite(Main, Update.ProcessTypes.Unspecified, "", False)
+
+        ' A clerk of the site's facility logs in, as at the program's start.
+        Dim Users As New UserList
+        Users.DBFind(UserList.DBFindEnum.ByUserName, "CLERK")
+        If Users.Count = 0 Then
+            Dim Facilities As New FacilityList
+            Dim Facility As Facility = Facilities.NewFacility
+            Facility.Name = "COUNTY JAIL"
+            Facility.DBNew()
+            Dim Clerk As User = Users.NewUser
+            Clerk.UserName = "CLERK"
+            Clerk.FirstName = "PAT"
+            Clerk.LastName = "CLERK"
+            Clerk.Password = "SECRET"
+            Clerk.IsActive = True
+            Clerk.SetSecurity(User.UserAccessFlag.IsAdmin, True)
+            Clerk.DefaultFacilityID = Facility.FacilityID
+            Clerk.DBNew()
+        End If
+        Assert.True(Initializer.LoginUser(Main, "CLERK", "SECRET"))
+
+        ' The station's cash drawer on its bank account, which login loads.
+        Dim Drawers As New CashDrawerList
+        Drawers.DBFind(CashDrawerList.DBFindEnum.All, "0")
+        If Drawers.Count = 0 Then
+            Dim Accounts As New BankAccountList
+            Dim Account As BankAccount = Accounts.NewBankAccount
+            Account.AccountName = "TRUST"
+            Account.DBNew()
+            Dim Drawer As CashDrawer = Drawers.NewCashDrawer
+            Drawer.Name = "FRONT"
+            Drawer.BankAccountID = Account.BankAccountID
+            Drawer.IsActive = True
+            Drawer.DBNew()
+        End If
+        Globals.GlobalSettings.LoadBankAccounts()
+        Globals.GlobalSettings.LoadCashDrawer()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If _SavedConfig Is Nothing Then File.Delete(_ConfigFile) Else File.WriteAllText(_ConfigFile, _SavedConfig)
+        Directory.Delete(_Folder, True)
+    End Sub
+
+    <Fact>
+    Public Sub TigerConversionOpensEachResidentOfTheFileWithItsBalance()
+        Dim FileName As String = Path.Combine(_Folder, "tiger.txt")
+        File.WriteAllLines(FileName, {
+            "ID;Inactive;Name;Cell;Balance with debt;Balance;Booked",
+            "T100;;SMITH JR, JOHN PAUL;B-12;20.00;25.00;01/05/2026",
+            "T200;;DOE, JANE;A-1;0;0;01/06/2026"})
+
+        Dim Conversion As New TigerResidentImport
+        Conversion.FileName = FileName
+        Conversion.Import()
+
+        Dim Residents As New FinancialEntityList
+        Residents.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, "T100")
+        Assert.Equal(1, Residents.Count)
+        Dim Smith As FinancialEntity = Residents(0)
+        Assert.Equal({"SMITH", "JR", "JOHN", "PAUL", "B-12"}, {Smith.LastName.Trim, Smith.SurName.Trim, Smith.FirstName.Trim, Smith.MiddleName.Trim, Smith.Location1.Trim})
+        Assert.True(Smith.IsActive)
+        Assert.Equal(2500L, CLng(Smith.GetPrimaryAccountBalance))
+
+        Residents.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, "T200")
+        Assert.Equal(1, Residents.Count)
+        Assert.Equal({"DOE", "JANE"}, {Residents(0).LastName.Trim, Residents(0).FirstName.Trim})
+        Assert.Equal(0L, CLng(Residents(0).GetPrimaryAccountBalance))
+    End Sub
+
+    <Fact>
+    Public Sub CaldenexACHFileClearsTheCardReleaseItNames()
+        Dim Residents As New FinancialEntityList
+        Dim Resident As FinancialEntity = Residents.NewEntity
+        Resident.EntityGroup = FinancialEntity.EntityGroupEnum.Resident
+        Resident.ResidentIDString = "C100"
+        Resident.LastName = "CARD"
+        Resident.FirstName = "CARL"
+        Resident.OpenEntity(Globals.GlobalSettings.Database, 8000, Transaction.AddTypeEnum.Cash, "")
+        Dim Agency As FinancialEntity = Residents.NewEntity
+        Agency.EntityGroup = FinancialEntity.EntityGroupEnum.SiteFund
+        Agency.Name = "DEBIT CARDS"
+        Agency.LastName = "DEBIT CARDS"
+        Agency.OpenEntity(Globals.GlobalSettings.Database, 0, Transaction.AddTypeEnum.Cash, "")
+        ' $50.00 of the resident's money billed to the card company onto his card: the release the
+        ' company's ACH file settles.
+        Dim TransID As Long = Resident.BillInternal(Nothing, Agency, 5000, "Debit card release")
+        Dim Release As DebitRelease = New DebitReleaseList().ReleaseCard(Resident.EntityID, CInt(TransID), "4111111111111234", 5000)
+
+        Dim FileName As String = Path.Combine(_Folder, "ACH_0105.csv")
+        File.WriteAllLines(FileName, {"Date,Card,Amount,Proxy", "01/05/2026,XXXXXXXXXXXX1234,50.00,", "01/05/2026,XXXXXXXXXXXX9999,12.00,"})
+        ' As the service's ACH import runs: the hash list read from the file, then the import.
+        Dim HashList As New clDebitCardHashListFromFile With {.DebitCardCompany = clDebitCardHashListFromFile.DebitCardCompanyType.Caldenex, .FileName = FileName}
+        HashList.Import(TFFileIOBase.FileLockParameters.Lock)
+        Dim Import As New clACHImport With {.HashInList = HashList.HashInList, .ProxyInList = HashList.ProxyInList, .FileName = FileName}
+        Import.Import(TFFileIOBase.FileLockParameters.Lock)
+
+        Dim Releases As New DebitReleaseList
+        Releases.DBFind(True, DebitReleaseList.DBFindEnum.ByID, Release.DebitReleaseID)
+        Dim ACH As New TransactionList
+        ACH.DBFind(True, TransactionList.DBFindEnum.TransactionByID, Releases(0).ACHTransactionID)
+        Assert.Equal(1, ACH.Count)
+        Assert.Equal(5000L, CLng(ACH(0).WriteAmount))
+        Assert.Equal(105L, CLng(ACH(0).CheckNumber))
+    End Sub
+
+    <Fact>
+    Public Sub PhoneRosterExportWritesOneLineEachResident()
+        Dim db As clDatabase.Database = Globals.GlobalSettings.Database
+        Globals.GlobalSettings.UserOptions.ICSEnforcerExportPath = _Folder
+        db.JoinTransaction()
+        Try
+            Dim NewResidents As New FinancialEntityList
+            Dim Resident As FinancialEntity = NewResidents.NewEntity
+            Resident.EntityGroup = FinancialEntity.EntityGroupEnum.Resident
+            Resident.ResidentIDString = "12"
+            Resident.LastName = "ROE"
+            Resident.FirstName = "RICHARD"
+            Resident.MiddleName = "Q"
+            Resident.PhonePassword = "4321"
+            Resident.Birthday = New Date(1990, 3, 4)
+            Resident.SocialSecurityID = "123-45-6789"
+            Resident.OpenEntity(db, 0, Transaction.AddTypeEnum.Cash, "")
+
+            Dim ResidentList As New FinancialEntityList
+            ResidentList.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, "12")
+            Dim Export As New RentaNexPhoneExport
+            Export.Export(ResidentList)
+        Finally
+            db.RollbackTransaction()
+        End Try
+
+        Dim Written As String = Directory.GetFiles(_Folder, "complete*.txt").Single
+        Assert.Contains("0012,ROE,RICHARD,Q,T,4321,03041990,6789", File.ReadAllLines(Written))
+    End Sub
+
+End Class
