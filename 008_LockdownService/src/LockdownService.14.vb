@@ -243,6 +243,7 @@ Partial Public Class LockdownService
     ''' </summary>
     Private Sub HandleIncomingLdsrvProbePackets(packetHeader As NetworkCommsDotNet.PacketHeader, connection As NetworkCommsDotNet.Connections.Connection, incomingString As String)
         Dim sc As New libLockdown.StationConfig()
+        sc.DBFind()
         EventLogEntry("Received Message  ", EventLogType.Information)
         Try
             Dim parts() As String = incomingString.Split({"|"c})

@@ -213,6 +213,7 @@ namespace ScanToolsPlusLink
 
     public enum L_DIAGMODE_ENUM
     {
+        L_DIAGMODE_ON = 0,
         L_DIAGMODE_DISPREADLVL = 1,
         L_DIAGMODE_DISPBUFFER = 2,
         L_DIAGMODE_NODISPLAY = 3

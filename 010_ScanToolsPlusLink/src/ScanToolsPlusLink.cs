@@ -215,10 +215,12 @@ namespace ScanToolsPlusLink
 	};
 	/// <summary>
 	/// Each mode is a distinct bit from 1 to 16, so several can be combined with OR. For example,
-	/// GENERRORS | SCANERRORS gives 3.
+	/// GENERRORS | SCANERRORS gives 3. MSGBOXES (no bit) leaves every error to the kernel's own
+	/// message boxes.
 	/// </summary>
 	public enum L_KERNEL_ERRORMODE_ENUM
 	{ 
+		L_KERNEL_ERRORMODE_MSGBOXES =  0,
 		L_CLIENTHANDLES_GENERRORS =  1,
 		L_CLIENTHANDLES_SCANERRORS =  2,
 		L_CLIENTHANDLES_SCANERRORS_BASIC =  4,
@@ -226,14 +228,26 @@ namespace ScanToolsPlusLink
 		L_KERNEL_ERRORMODE_CLIENTHANDLES_PAUSEONEDITFAILURES =  16
 	};
 	/// <summary>
-	/// The light sources are the bits 0x10 and 0x20. Zero keeps the source already in effect.
+	/// The light sources are the bits 0x10, 0x20 and 0x40. Zero keeps the source already in effect.
 	/// </summary>
 	public enum L_LIGHT_SOURCE_ENUM
 	{ 
 		L_LIGHT_SOURCE_USE_CURRENT =  0,
 		L_LIGHT_SOURCE_IR =  0x10,
-		L_LIGHT_SOURCE_RED =  0x20
+		L_LIGHT_SOURCE_RED =  0x20,
+		L_LIGHT_SOURCE_UV =  0x40
 	};
+	/// <summary>
+	/// The numeric yes/no of the scanner's configuration flags (HardwareConfig.Disable*).
+	/// </summary>
+	public static class Utilities
+	{
+		public enum YesNumber
+		{
+			No =  0,
+			Yes =  1
+		};
+	}
 	/// <summary>
 	/// Values 4 to 11 carry names 3 to 10, so each name is one lower than its numeric value. For
 	/// example, L_MARKTHRESH_3 is 4.

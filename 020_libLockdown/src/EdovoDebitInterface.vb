@@ -45,4 +45,47 @@ Public Class EdovoDebitInterface
         Next
         Return JsonConvert.SerializeObject(Pending)
     End Function
+
+    ''' <summary>
+    ''' Cashes out the resident's Edovo phone time on release: Edovo releases the balance through the
+    ''' Edovo proxy, the released amount is paid from the phone card fund to the resident, and an
+    ''' EdovoDebitTimeRefund interface record for that payment is processed at once. True when
+    ''' nothing was left to refund or the refund completed.
+    ''' </summary>
+    Public Function RefundInmate(ByVal Resident As FinancialEntity) As Boolean
+        Dim CashAccount As FinancialEntity = GlobalSettings.SiteFunds.Find(GlobalSettings.UserOptions.PhoneCardFund(""))
+        If CashAccount Is Nothing Then
+            EventLogEntry(Me.GetType, "Edovo Refund Error: Phone Card Fund not set.", EventLogType.Error)
+            Return False
+        End If
+
+        Dim Response As EdovoRefundResidentResponse = ServiceWrappers.GetEdovoDebitTimeService.ResidentRelease(GlobalSettings.UserOptions.LockdownTransferAccessToken(""),
+                        GlobalSettings.UserOptions.CysariaWSUserKey(""), Resident.PhoneInterfaceResidentID, GlobalSettings.UserOptions.PhoneInterfaceServiceEndpoint(""))
+        If Response Is Nothing OrElse Response.ResponseCode <> EdovoRefundResidentResponse.ResponseCodeEnum.Success Then
+            EventLogEntry(Me.GetType, "Edovo Refund Error: " & If(Response Is Nothing, "no response", Response.Message), EventLogType.Error)
+            Return False
+        End If
+
+        ' Edovo answers in dollars.
+        Dim Amount As Long = CLng(Response.ReleasedAmount * 100D)
+        If Amount <= 0 Then Return True
+
+        Dim FinancialInt As New FinancialInterface
+        Try
+            GlobalSettings.Database.JoinTransaction()
+            Dim TransactionID As Long = CashAccount.BillInternal(Nothing, Resident, Amount, "Phone Time Refund", Transaction.BillTypeEnum.PhoneTimeRefund, 0, 0L, DateNow(), DateNow(), "",
+                                                                 0L, 0L, 0L, True, 0L, True, True, Nothing, 0)
+            FinancialInt.DoImmediateTFUpload = False
+            FinancialInt.Type = FinancialInterface.FinancialInterfaceTypes.EdovoDebitTimeRefund
+            FinancialInt.EntityID = CInt(Resident.EntityID)
+            FinancialInt.TransactionID = CInt(TransactionID)
+            FinancialInt.DBNew(Nothing)
+            FinancialInt.ProcessTransaction(True, True)
+            GlobalSettings.Database.CommitTransaction()
+        Catch ex As Exception
+            GlobalSettings.Database.RollbackTransaction()
+            Throw
+        End Try
+        Return FinancialInt.IsComplete
+    End Function
 End Class

@@ -17,6 +17,8 @@ Public Class InventoryReceiptFormats
         Mobile55MM = 6
         TallyGenicomLetter = 7
         EpsonDotMatrix = 8
+        Pad1Part = 9
+        Pad2Part = 10
     End Enum
 
     ''' <summary>
@@ -44,6 +46,10 @@ Public Class InventoryReceiptFormats
                 Name = "TallyGenicom Letter"
             Case InventoryReceiptTypes.EpsonDotMatrix
                 Name = "Epson Dot Matrix"
+            Case InventoryReceiptTypes.Pad1Part
+                Name = "1 Part Pad"
+            Case InventoryReceiptTypes.Pad2Part
+                Name = "2 Part Pad"
         End Select
 
         Return Name

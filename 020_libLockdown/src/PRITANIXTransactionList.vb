@@ -46,6 +46,9 @@ Public Class PRITANIXTransactionList
         AllBetweenDates
         All
         ByPrimaryEntityID
+        AccountMatch
+        ExcludeAccountMatchSingleEntry
+        PRITANIXView
     End Enum
     Public Overloads Function DBFind(ByVal ClearRecords As Boolean, _
         ByVal Type As DBFindEnum, ByVal Value As Object) As Object

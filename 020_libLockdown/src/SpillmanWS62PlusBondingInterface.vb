@@ -11,6 +11,15 @@ Imports System.Xml
 Public Class SpillmanWS62PlusBondingInterface
 
     ''' <summary>
+    ''' How a new bond's agency is found, as SpillmanWS62PlusBondingImportMethod stores it: by the
+    ''' row's Bondsman name, or always the default bond agency of the Spillman 6.2+ settings.
+    ''' </summary>
+    Public Enum BondAgencyImportMethod
+        Bondsman_Name = 0
+        Default_Bond_Agency = 1
+    End Enum
+
+    ''' <summary>
     ''' With CancelMissingBonds, the open bonds of the residents named in the reply whose arrest
     ''' numbers the reply no longer lists are cancelled too.
     ''' </summary>
@@ -38,7 +47,12 @@ Public Class SpillmanWS62PlusBondingInterface
             If Field("BondStatus") = "1" Then
                 If Existing IsNot Nothing Then Transaction.CancelBond(Existing, Existing.Detail, TransactionDetail.BondStatuses.Cancelled, DateNow(), DateNow())
             ElseIf Existing Is Nothing Then
-                Dim Agency As FinancialEntity = Agencies.Find(FinancialEntityList.FindEnum.ByName, Field("Bondsman"))
+                Dim Agency As FinancialEntity
+                If GlobalSettings.UserOptions.SpillmanWS62PlusBondingImportMethod = BondAgencyImportMethod.Default_Bond_Agency Then
+                    Agency = Agencies.Find(GlobalSettings.UserOptions.SpillmanWS62PlusBondingDefaultBondAgency)
+                Else
+                    Agency = Agencies.Find(FinancialEntityList.FindEnum.ByName, Field("Bondsman"))
+                End If
                 If Agency Is Nothing Then Throw New Exception("Bond agency '" & Field("Bondsman") & "' not found for bond " & Field("ArrestNumber") & ".")
                 Resident.CreateBond(Nothing, Agency, CLng(CDec(Field("BondAmount")) * 100), Transaction.BondTypes.Cash, Field("Comment"), Field("CaseNumber"), "", "",
                                     Field("ArrestNumber"), "", True, True, True, "", Date.MinValue, "", 0, DateNow(), DateNow(), "", 0, 0, False, Date.MinValue)

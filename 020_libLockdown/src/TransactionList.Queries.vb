@@ -162,11 +162,13 @@ Partial Public Class TransactionList
                 db.DBSelectQuery(ClearRecords, _ds, Adapter)
                 Return True
 
-            Case DBFindEnum.AllChecks, DBFindEnum.MoneyCounts, DBFindEnum.CustomerInvoicesAllPosted, DBFindEnum.AllTransactions, DBFindEnum.TransactionsByTypeEntityDate, DBFindEnum.ByBondPaymentDate
+            Case DBFindEnum.AllChecks, DBFindEnum.MoneyCounts, DBFindEnum.CustomerInvoicesAllPosted, DBFindEnum.AllTransactions, DBFindEnum.TransactionsByTypeEntityDate, DBFindEnum.ByBondPaymentDate,
+                 DBFindEnum.AllCashDisbursements
                 ' Searches over a period: the date bounds (and user, if any) are staged by the
                 ' DBFind overload the caller used, and Value is 0 or a transaction type.
                 Select Case Type
                     Case DBFindEnum.AllChecks : db.AddSelectParameter("TransactionType", Transaction.TransactionType.Check)
+                    Case DBFindEnum.AllCashDisbursements : db.AddSelectParameter("TransactionType", Transaction.TransactionType.CashDisbursement)
                     Case DBFindEnum.MoneyCounts : db.AddSelectParameter("TransactionType", Transaction.TransactionType.MoneyCount)
                     Case DBFindEnum.CustomerInvoicesAllPosted
                         db.AddSelectParameter("TransactionType", Transaction.TransactionType.CustomerInvoice)

@@ -280,6 +280,20 @@ Partial Public Class UserOptions
         End Set
     End Property
 
+    ''' <summary>
+    ''' Address of the ADOC trust fund (ITF) web service. Blank keeps the address the web
+    ''' reference was generated with.
+    ''' </summary>
+    Public Property ADOCCommissaryServiceEndpoint(Optional ByVal ControlName As String = "") As String
+        Get
+            If ControlName.Length > 0 Then Me.ControlHash.Add(ControlName, "ADOCCommissaryServiceEndpoint")
+            Return Me._Registry.GetSettingDB("ADOCCommissaryServiceEndpoint", "", GlobalSettings.Database, True, False)
+        End Get
+        Set(value As String)
+            Me._Registry.SaveSettingDB("ADOCCommissaryServiceEndpoint", value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
+        End Set
+    End Property
+
     Public Property VisionAirInterfaceStripJCA(Optional ByVal ControlName As String = "") As Boolean
         Get
             If ControlName.Length > 0 Then Me.ControlHash.Add(ControlName, "VisionAirInterfaceStripJCA")

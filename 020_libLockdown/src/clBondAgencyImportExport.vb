@@ -57,7 +57,6 @@ Public Class clBondAgencyImportExport
         Agency.DriversLicense = Fields(AgencyFields.VendorNumber)
         Agency.IsActive = Fields(AgencyFields.Active) <> "0"
         Agency.EntityGroup = FinancialEntity.EntityGroupEnum.SiteFund
-        Agency.EntitySubGroup = FinancialEntity.FundSubGroups.DebitAgency
         Agency.IsBondFund = True
         If Agency.IsNew Then
             Agency.OpenEntity(GlobalSettings.Database, 0, Nothing, "", False, DateTime.Now, DateTime.Now, "", 0, 0, False)

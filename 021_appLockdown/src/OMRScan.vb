@@ -243,7 +243,7 @@ Public Class OMRScan
 
     Public Sub Diagnose(ByVal mode As ScanToolsPlusLink.L_DIAGMODE_ENUM, ByVal port As ScanToolsPlusLink.L_PORT_ENUM)
         Try
-            myScanMgr.SetKernelErrorMode(L_KERNELERRORMODE_ENUM.L_KERNELERRORMODE_MSGBOXES)
+            myScanMgr.SetKernelErrorMode(L_KERNEL_ERRORMODE_ENUM.L_KERNEL_ERRORMODE_MSGBOXES)
             myScanMgr.Diagnose(mode, port)
         Catch e As Runtime.InteropServices.COMException
             MsgBox("Diagnose Failed" & vbCrLf & e.Message & " #(" & Hex(e.ErrorCode) & ")")

@@ -12,9 +12,9 @@ Public Class frmBalanceTransfer
         'Add any initialization after the InitializeComponent() call
         Icon = My.Resources.MoneyIcon
 
-        ' Swank cards only take transfers onto the card, so the direction is fixed here and the
+        ' Caldenex cards only take transfers onto the card, so the direction is fixed here and the
         ' toggle button ignores clicks for this library.
-        If GlobalSettings.UserOptions.DebitCardLibrary = DebitCardLibraryEnum.Swank Then
+        If GlobalSettings.UserOptions.DebitCardLibrary = libDebitCards.ModGeneral.DebitLibrary.Caldenex Then
             _TransferToCard = True
             cmdTransferType.Appearance.Image = picLeftArrow.Image
         Else
@@ -52,9 +52,9 @@ Public Class frmBalanceTransfer
 
             SetMaxAmount()
 
-            If GlobalSettings.UserOptions.DebitCardLibrary = DebitCardLibraryEnum.Swank Then
+            If GlobalSettings.UserOptions.DebitCardLibrary = libDebitCards.ModGeneral.DebitLibrary.Caldenex Then
 
-                ' For Swank, WRProperty must hold at least one item, since the card number is
+                ' For Caldenex, WRProperty must hold at least one item, since the card number is
                 ' taken from its first entry.
                 _CurrentBalance = DebitCardsTokenized.GetCardBalanceLong(WRProperty.Item(0).ItemNumber)
 
@@ -75,7 +75,7 @@ Public Class frmBalanceTransfer
         Else
             Try
                 If Not GlobalSettings.UserOptions.DebitDemoMode Then
-                    If GlobalSettings.UserOptions.DebitCardLibrary = DebitCardLibraryEnum.Swank Then
+                    If GlobalSettings.UserOptions.DebitCardLibrary = libDebitCards.ModGeneral.DebitLibrary.Caldenex Then
                         nmAmount.MaxValue = DebitCardsTokenized.GetCardBalance(WRProperty.Item(0).ItemNumber)
                     Else
                         nmAmount.MaxValue = libDebitCards.ModGeneral.GetvirtualCardBalance(GlobalSettings.UserOptions.CreditCardSiteCode, Resident.GUIDRef, GlobalSettings.UserOptions.TransysaClientID, GlobalSettings.UserOptions.TransysaVirtualANI, GlobalSettings.UserOptions.TransysaVirtualAgentNumber, WSTokenManager.GetServiceAnswerComponents(Of libDebitCards.SecureDebitCards.AccessTokenAnswerComponents)(GetCreds)) / 100
@@ -109,7 +109,7 @@ Public Class frmBalanceTransfer
                 Return
             End If
 
-            If GlobalSettings.UserOptions.DebitCardLibrary = DebitCardLibraryEnum.Swank Then
+            If GlobalSettings.UserOptions.DebitCardLibrary = libDebitCards.ModGeneral.DebitLibrary.Caldenex Then
                 If _TransferToCard Then
                     ' Defaults to Yes so amounts within the limit go through without a prompt;
                     ' going over the limit only warns and does not block.
@@ -154,7 +154,7 @@ Public Class frmBalanceTransfer
     End Sub
 
     Private Sub cmdTransferType_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTransferType.Click
-        If GlobalSettings.UserOptions.DebitCardLibrary <> DebitCardLibraryEnum.Swank Then
+        If GlobalSettings.UserOptions.DebitCardLibrary <> libDebitCards.ModGeneral.DebitLibrary.Caldenex Then
             _TransferToCard = Not _TransferToCard
             If _TransferToCard Then
                 cmdTransferType.Appearance.Image = picLeftArrow.Image

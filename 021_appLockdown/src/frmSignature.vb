@@ -253,12 +253,12 @@ Public Class frmSignature
             ReDim TabletPath(127)
             Dim Success As Boolean
             Try
-                Dim DeviceReader As New libLockdown.DeviceManagement
+                Dim DeviceReader As New libBookingKiosk.DeviceManagement
                 Dim StorageGuid As Guid = Guid.Empty
                 Dim i, status As Integer
                 Dim y As Boolean
-                Dim FileManagement As New libLockdown.FileIOApiDeclarations.SECURITY_ATTRIBUTES
-                Dim Hid As New libLockdown.Hid
+                Dim FileManagement As New libBookingKiosk.FileIOApiDeclarations.SECURITY_ATTRIBUTES
+                Dim Hid As New libBookingKiosk.Hid
 
                 FileManagement.lpSecurityDescriptor = 0
                 FileManagement.bInheritHandle = True
@@ -268,7 +268,7 @@ Public Class frmSignature
                 Dim PID As Short = &H43
 
                 'Call the GetHidGuid routine from the Hid.dll.
-                libLockdown.HidApiDeclarations.HidD_GetHidGuid(StorageGuid)
+                libBookingKiosk.HidApiDeclarations.HidD_GetHidGuid(StorageGuid)
 
                 'Store the return value in a string for display in a message box
                 Dim MyDeviceGuidString As String = StorageGuid.ToString
@@ -280,14 +280,14 @@ Public Class frmSignature
                     'For each device in the array, display the device path.
                     i = 0
                     Do
-                        status = libLockdown.FileIOApiDeclarations.CreateFile(TabletPath(i), 0, libLockdown.FileIOApiDeclarations.FILE_SHARE_READ Or libLockdown.FileIOApiDeclarations.FILE_SHARE_WRITE, FileManagement, libLockdown.FileIOApiDeclarations.OPEN_EXISTING, 0, 0)
-                        If status <> libLockdown.FileIOApiDeclarations.INVALID_HANDLE_VALUE Then
+                        status = libBookingKiosk.FileIOApiDeclarations.CreateFile(TabletPath(i), 0, libBookingKiosk.FileIOApiDeclarations.FILE_SHARE_READ Or libBookingKiosk.FileIOApiDeclarations.FILE_SHARE_WRITE, FileManagement, libBookingKiosk.FileIOApiDeclarations.OPEN_EXISTING, 0, 0)
+                        If status <> libBookingKiosk.FileIOApiDeclarations.INVALID_HANDLE_VALUE Then
 
                             'Use the SizeOf function to get the length of the attributes structure.
                             Hid.DeviceAttributes.Size = System.Runtime.InteropServices.Marshal.SizeOf(Hid.DeviceAttributes)
 
                             'Retrieve a structure that contains the device's attributes.
-                            y = libLockdown.HidApiDeclarations.HidD_GetAttributes(CInt(status), Hid.DeviceAttributes)
+                            y = libBookingKiosk.HidApiDeclarations.HidD_GetAttributes(CInt(status), Hid.DeviceAttributes)
 
                             'Find out if the device matches the one we're looking for.
                             If (y = True) Then
@@ -299,7 +299,7 @@ Public Class frmSignature
                         End If
 
                         'Close the open handle to the file object.
-                        y = libLockdown.FileIOApiDeclarations.CloseHandle(status)
+                        y = libBookingKiosk.FileIOApiDeclarations.CloseHandle(status)
                         i += 1
                     Loop Until (TabletFound = True Or i = UBound(TabletPath) + 1)
                 End If

@@ -23,7 +23,7 @@ Public Class frmStoredCardPayoff
         Dim Fee As Integer
         Dim TotalCharge As Integer
         Dim CCResult As Integer
-        Dim CCProcessor As libLockdown.CCService.WSProcessingCompany
+        Dim CCProcessor As Integer
         Dim CardRef As String
         Dim AuthNo As String
         Dim ValidationCode As String

@@ -297,7 +297,7 @@ Partial Public Class frmUserOptions
             AsyncScanningInProgress = True
         End If
         ' Diagnosis always targets COM port A, not the port chosen in cmbScanPort.
-        myScanMgr.Diagnose(ScanToolsPlusLink.L_DIAGMODE_ENUM.DIAGMODE_ON, ScanToolsPlusLink.L_PORT_ENUM.L_PORT_COM1)
+        myScanMgr.Diagnose(ScanToolsPlusLink.L_DIAGMODE_ENUM.L_DIAGMODE_ON, ScanToolsPlusLink.L_PORT_ENUM.L_PORT_COM1)
     End Sub
 
     Private Sub cmdScanConfigure_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdScanConfigure.Click

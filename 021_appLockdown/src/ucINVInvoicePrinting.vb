@@ -19,8 +19,8 @@ Public Class ucINVInvoicePrinting
     Public Sub Start()
         ' The copy editor is made visible only for formats other than the two pad formats. The
         ' value is reset to 1 in every case.
-        If Not (Globals.GlobalSettings.UserOptions.INVResidentReceiptFormat = UserOptions.ReceiptType.Pad2Part Or _
-            Globals.GlobalSettings.UserOptions.INVResidentReceiptFormat = UserOptions.ReceiptType.Pad1Part) Then
+        If Not (Globals.GlobalSettings.UserOptions.INVResidentReceiptFormat = InventoryReceiptFormats.InventoryReceiptTypes.Pad2Part Or _
+            Globals.GlobalSettings.UserOptions.INVResidentReceiptFormat = InventoryReceiptFormats.InventoryReceiptTypes.Pad1Part) Then
             nmReceiptCopies.Visible = True
         End If
         nmReceiptCopies.Value = 1

@@ -1886,8 +1886,8 @@ Partial Public Class ucInmate
                         moneyxferdlg.Resident = _Inmate
                         'The money transfer dialog can only handle one work release card
                         'per resident.
-                        If Globals.GlobalSettings.UserOptions.DebitCardLibrary = DebitCardLibraryType.USGS Then
-                            ' With the USGS library, the dialog opens only if the resident has a
+                        If Globals.GlobalSettings.UserOptions.DebitCardLibrary = libDebitCards.ModGeneral.DebitLibrary.Caldenex Then
+                            ' With the Caldenex library, the dialog opens only if the resident has a
                             ' work release card list. Other libraries open the dialog directly.
                             Dim cards As New ResidentPropertyList
                             cards.DBFind(True, ResidentPropertyList.DBFindEnum.ByGroupAndEntityID, Globals.GlobalSettings.UserOptions.WorkReleaseDebitCardPropertyGroupID, _Inmate.EntityID, 0)
@@ -2090,7 +2090,7 @@ Partial Public Class ucInmate
                             pRelease.Export(Inmate, Nothing)
                             MsgBox("Pre-Release has been initiated.  Please give all refunds at least three minutes to complete.")
                         ElseIf Globals.GlobalSettings.UserOptions.ICSEnforcerEnabled Then
-                            If Globals.GlobalSettings.UserOptions.PhoneAllowPhoneTimeRefunds AndAlso Not ProcessICSCashout() Then
+                            If Globals.GlobalSettings.UserOptions.PhoneAllowPhoneTimeRefunds AndAlso Not ICSEnforcerIO.ProcessICSCashout(Inmate) Then
                                 MessageBox.Show("There was a problem cashing out the resident's phone account.  Phone time may not have been refunded.", "Lockdown")
                             End If
                         ElseIf Globals.GlobalSettings.UserOptions.CysaRiaWSInterfaceEnabled Then

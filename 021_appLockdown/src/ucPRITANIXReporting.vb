@@ -185,10 +185,10 @@ Public Class ucPRITANIXReporting
             If Me.chkCheckRegister.Checked Then
 
                 loChecks = New TransactionList
-                loChecks.DBFind(True, TransactionList.DBFindEnum.ExcludeRegistersAndVoided, 0, 0, dtStart, dtEnd)
+                loChecks.DBFind(True, TransactionList.DBFindEnum.AllChecks, 0, 0, dtStart, dtEnd)
                 For Each tItem In loChecks
                     If tItem.IsVoided Then
-                        loChecks.DBFind(False, TransactionList.DBFindEnum.Voided, tItem)
+                        loChecks.DBFind(False, TransactionList.DBFindEnum.VoidsForTransaction, tItem)
                     End If
                 Next
                 ' The sort is applied after all rows are loaded, so any rows added in the loop
@@ -209,7 +209,7 @@ Public Class ucPRITANIXReporting
             If Me.chkCashDisbursement.Checked Then
 
                 loTrans2 = New TransactionList
-                loTrans2.DBFind(True, TransactionList.DBFindEnum.CashiersDisbursements, 0, 0, dtStart, dtEnd)
+                loTrans2.DBFind(True, TransactionList.DBFindEnum.AllCashDisbursements, 0, 0, dtStart, dtEnd)
 
                 loCashDrawerDisbursement = New rptCashDisbursementsPRITANIX
                 loCashDrawerDisbursement.Transactions = loTrans2
@@ -227,7 +227,7 @@ Public Class ucPRITANIXReporting
                 loTrans3 = New TransactionList
                 ' The Cash Report passes False as the third argument, where both daily-subtotal
                 ' reports pass True.
-                loTrans3.DBFind(True, TransactionList.DBFindEnum.CashReceiptsPRITANIX, False, 0, dtStart, dtEnd)
+                loTrans3.DBFind(True, TransactionList.DBFindEnum.AllMoneyReceipts, False, 0, dtStart, dtEnd)
 
                 loMoneyReceiptsPRITANIX = New rptMoneyReceiptsPRITANIX
                 loMoneyReceiptsPRITANIX.Transactions = loTrans3
@@ -244,7 +244,7 @@ Public Class ucPRITANIXReporting
             If Me.chkMoneyReceiptsDaily.Checked Then
 
                 loTrans4 = New TransactionList
-                loTrans4.DBFind(True, TransactionList.DBFindEnum.CashReceiptsPRITANIX, True, 0, dtStart, dtEnd)
+                loTrans4.DBFind(True, TransactionList.DBFindEnum.AllMoneyReceipts, True, 0, dtStart, dtEnd)
 
 
                 loMoneyReceiptsPRITANIXDaily = New rptMoneyReceiptsPRITANIX
@@ -263,7 +263,7 @@ Public Class ucPRITANIXReporting
             If Me.chkMoneyReceiptsDailySubtotals.Checked Then
 
                 loTransDaily = New TransactionList
-                loTransDaily.DBFind(True, TransactionList.DBFindEnum.CashReceiptsPRITANIX, True, 0, dtStart, dtEnd)
+                loTransDaily.DBFind(True, TransactionList.DBFindEnum.AllMoneyReceipts, True, 0, dtStart, dtEnd)
 
 
                 loMoneyReceiptsPRITANIXSubtotals = New rptMoneyReceiptsPRITANIX
@@ -301,7 +301,7 @@ Public Class ucPRITANIXReporting
 
                 lCommTotals = New rptCommissaryTotals
                 loEntities = New FinancialEntityList
-                loEntities.DBFind(True, FinancialEntityList.DBFindEnum.FilterByGroup, FinancialEntity.EntityGroupEnum.Inmate)
+                loEntities.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident)
 
                 If Me.txtDorm.Text.Trim.Length > 0 Then
                     ' Single quotes are doubled for the filter expression. The dorm text matches
@@ -329,8 +329,8 @@ Public Class ucPRITANIXReporting
                 lInmateTrans = New rptInmateTransactions
                 loEntities2 = New FinancialEntityList
                 loTrans5 = New TransactionList
-                loTrans5.DBFind(True, TransactionList.DBFindEnum.InmateTransactions, 0, 0, dtStart.ToString, dtEnd.ToString)
-                loEntities2.DBFind(True, FinancialEntityList.DBFindEnum.FilterByGroup, FinancialEntity.EntityGroupEnum.Inmate)
+                loTrans5.DBFind(True, TransactionList.DBFindEnum.AllTransactions, 0, 0, dtStart.ToString, dtEnd.ToString)
+                loEntities2.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident)
 
                 ' The opening parenthesis before PrimaryEntityID closes at the start of the next
                 ' line, and the NOT IN list closes after the last type. Keep them balanced when
@@ -370,12 +370,12 @@ Public Class ucPRITANIXReporting
                 loTrans6 = New TransactionList
                 loTrans7 = New TransactionList
                 loTrans7.Clear()
-                loTrans6.DBFind(True, TransactionList.DBFindEnum.CommissaryAdjustmentsPRITANIX, 0, 0, dtStart, dtEnd)
+                loTrans6.DBFind(True, TransactionList.DBFindEnum.InventoryAdjustmentsAll, 0, 0, dtStart, dtEnd)
                 ' Only rows with a negative ClrAmount are kept. Each is then looked up again by
                 ' TransactionID into loTrans7, which feeds the report.
                 loTrans6.ActivateFilter("ClrAmount < 0", "", DataViewRowState.CurrentRows)
                 For Each lTrans In loTrans6
-                    loTrans7.DBFind(False, TransactionList.DBFindEnum.Search, lTrans.TransactionID)
+                    loTrans7.DBFind(False, TransactionList.DBFindEnum.TransactionByID, lTrans.TransactionID)
                 Next
                 loTrans7.ActivateFilter("", "DatePosted ASC", DataViewRowState.CurrentRows)
                 loCommAdj.Transactions = loTrans7
@@ -390,13 +390,13 @@ Public Class ucPRITANIXReporting
                 Dim rpt As New rptPhoneCardsSold
                 Dim RPList As New ResidentPropertyList
                 Dim PGroupList As New PropertyGroupList
-                PGroupList.DBFind(PropertyGroupList.DBFindEnum.GroupName, libLockdown.Globals.GlobalSettings.UserOptions.PhoneCardGroup(""))
+                PGroupList.DBFind(PropertyGroupList.DBFindEnum.ByGroupName, libLockdown.Globals.GlobalSettings.UserOptions.PhoneCardGroup(""))
                 ' With no phone card group set up, only a message is shown, and the remaining
                 ' checked reports still run. If several groups match, the first one is used.
                 If PGroupList.Count = 0 Then
                     MessageBox.Show("No Phone Card group assigned", "No Group Assigned")
                 Else
-                    RPList.DBFind(True, ResidentPropertyList.DBFindEnum.PropertyGroupID, PGroupList.Item(0).PropertyGroupID, 0, dtStart, dtEnd, 0)
+                    RPList.DBFind(True, ResidentPropertyList.DBFindEnum.ByGroupID, PGroupList.Item(0).PropertyGroupID, 0, dtStart, dtEnd, 0)
                     rpt.PhoneCards = RPList
                     rpt.StartDate = dtStart
                     rpt.EndDate = dtEnd
@@ -442,7 +442,7 @@ Public Class ucPRITANIXReporting
                 Dim tlist As New TransactionList
                 ' This uses the same query as the Check Register, but without the voided lookups
                 ' or the sort.
-                tlist.DBFind(True, TransactionList.DBFindEnum.ExcludeRegistersAndVoided, 0, 0, dtStart, dtEnd)
+                tlist.DBFind(True, TransactionList.DBFindEnum.AllChecks, 0, 0, dtStart, dtEnd)
                 rpt.Checks = tlist
                 rpt.SubTitle = "From " & dtStart.ToString & " to " & dtEnd.ToString
                 rpt.Title = "Positive Pay"

@@ -353,11 +353,11 @@ Partial Public Class ucTransactionList
                 Else
                     sb.Append(" OR (TransactionType = " & Transaction.TransactionType.BillPayment & " AND (ParentTransactionID = 0 OR SecEntityID IN " & allowedPayments & "))")
                 End If
-                ' Only top-level voids are listed.
+                ' Only top-level payment voids are listed.
                 If sb.Length < 1 Then
-                    sb.Append("TransactionType = " & Transaction.TransactionType.Void & " AND ParentTransactionID = 0")
+                    sb.Append("TransactionType = " & Transaction.TransactionType.BillPaymentVoid & " AND ParentTransactionID = 0")
                 Else
-                    sb.Append(" OR (TransactionType = " & Transaction.TransactionType.Void & " AND ParentTransactionID = 0)")
+                    sb.Append(" OR (TransactionType = " & Transaction.TransactionType.BillPaymentVoid & " AND ParentTransactionID = 0)")
                 End If
 
             End If
