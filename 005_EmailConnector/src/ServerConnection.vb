@@ -246,12 +246,12 @@ Public Class ServerConnection
 
     Private Sub FillRequests()
         Dim IsConnected As Boolean = False
-        Dim LastLockdownTickCount As Date = Now
+        Dim LastLockdownTickCount As Date = Date.MinValue
 
         Do
             'Check the Lockdown.Database connection
             Try
-                ' Reading Database is used as a probe every 30 seconds. If it throws, the catch
+                ' Reading Database is used as a probe on the first pass, then every 30 seconds. If it throws, the catch
                 ' logs in again.
                 If Now.Subtract(LastLockdownTickCount).TotalSeconds > 30 Then
                     LastLockdownTickCount = Now

@@ -35,7 +35,13 @@ Module modGeneral
     Function IsPhoneConnectorInstalledLocally() As Boolean
         Dim installed As Boolean = False
         Dim sc As System.ServiceProcess.ServiceController
-        For Each sc In System.ServiceProcess.ServiceController.GetServices()
+        Dim services() As System.ServiceProcess.ServiceController = {}
+        Try
+            services = System.ServiceProcess.ServiceController.GetServices()
+        Catch ex As NotImplementedException
+            ' Mono lists no services on Unix: no local connector is found there.
+        End Try
+        For Each sc In services
             ' Only a running service counts; a stopped one returns False.
             If sc.ServiceName = "Lockdown Phone Connector" And (sc.Status = ServiceProcess.ServiceControllerStatus.Running) Then
                 installed = True

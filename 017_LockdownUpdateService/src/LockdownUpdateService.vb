@@ -87,7 +87,7 @@ Public Class LockdownUpdateService
 			End If
 			If site IsNot Nothing Then
 				Try
-					Init.InitializeSite(site, libLockdown.Update.ProcessTypes.Lockdown)
+					Init.InitializeSite(site, libLockdown.Update.ProcessTypes.Lockdown, libLockdown.Globals.GlobalSettings.StationConfig.ServiceUserName)
 					_Users = libLockdown.Globals.GlobalSettings.StationConfig.ServiceUserName.Split(","c)
 					Dim LockdownUpdater As libLockdown.Update
 					LockdownUpdater = libLockdown.Update.GetUpdater(libLockdown.Update.ProcessTypes.Lockdown)

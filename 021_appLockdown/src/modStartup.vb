@@ -262,7 +262,7 @@ Module modStartup
 
                     'Initialise site and login user
                     Try
-                        DatabaseInit.InitializeSite(lSite, libLockdown.Update.ProcessTypes.Lockdown)
+                        DatabaseInit.InitializeSite(lSite, libLockdown.Update.ProcessTypes.Lockdown, strUserName)
                     Catch ex As libLockdown.DatabaseConnectionException
 
                         ' ATM mode only writes to the event log, with no dialog to block an
@@ -360,7 +360,7 @@ Module modStartup
                             bManualLoginRequired = True
                         Else
 
-                            DatabaseInit.InitializeSite(lSite, libLockdown.Update.ProcessTypes.Lockdown)
+                            DatabaseInit.InitializeSite(lSite, libLockdown.Update.ProcessTypes.Lockdown, strUserName)
                             bManualLoginRequired = Not DatabaseInit.LoginUser(lSite, strUserName, strPassword)
 
                         End If

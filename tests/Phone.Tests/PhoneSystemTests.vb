@@ -22,10 +22,17 @@ Public Class PhoneSystemTests
     End Sub
 
     Private Function WriteConfig(ByVal boards As String, ByVal voiceFormat As String, ByVal defaultDll As String) As String
-        Dim file As String = Path.Combine(_Dir, "engine.xml")
+        Return WriteConfig(_Dir, boards, voiceFormat, defaultDll)
+    End Function
+
+    ''' <summary>
+    ''' The engine's configuration in folder dir, with its log there too.
+    ''' </summary>
+    Friend Shared Function WriteConfig(ByVal dir As String, ByVal boards As String, ByVal voiceFormat As String, ByVal defaultDll As String) As String
+        Dim file As String = Path.Combine(dir, "engine.xml")
         Dim settings As String = ""
         For Each kv As String() In New String()() {
-                New String() {"LogFile", Path.Combine(_Dir, "engine.log")}, New String() {"LogLevel", "0"}, New String() {"LogMaxSize", "1000000"},
+                New String() {"LogFile", Path.Combine(dir, "engine.log")}, New String() {"LogLevel", "0"}, New String() {"LogMaxSize", "1000000"},
                 New String() {"LogDisable", "false"}, New String() {"ServerName", "localhost"}, New String() {"ServerLogin", "Monitor"},
                 New String() {"ServerPassword", "Monitor"}, New String() {"ServerIpPort", "0"}, New String() {"ServerUserDefinedFields", "5"},
                 New String() {"ServerNumPorts", "2"}, New String() {"DatabaseConnectString", ""}, New String() {"NumBoards", "1"},
@@ -43,7 +50,7 @@ Public Class PhoneSystemTests
         Return file
     End Function
 
-    Private Function WaitForText(ByVal file As String, ByVal text As String, ByVal count As Integer) As Boolean
+    Friend Shared Function WaitForText(ByVal file As String, ByVal text As String, ByVal count As Integer) As Boolean
         Dim until As Date = Now.AddSeconds(20)
         While Now < until
             If IO.File.Exists(file) Then

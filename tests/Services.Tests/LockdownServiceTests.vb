@@ -1,0 +1,77 @@
+Imports System.Net
+Imports NetworkCommsDotNet
+Imports NetworkCommsDotNet.Connections
+Imports NetworkCommsDotNet.Connections.UDP
+
+''' <summary>
+''' The back-office service (008) as it runs from OnStart: its first ten-second tick opens the
+''' site, starts listening for the stations' server probe, and logs in; its timer work reaches the
+''' site database.
+''' </summary>
+Public Class LockdownServiceTests
+    Implements IClassFixture(Of LockdownServiceFixture)
+
+    Private ReadOnly _Fixture As LockdownServiceFixture
+
+    Public Sub New(ByVal Fixture As LockdownServiceFixture)
+        _Fixture = Fixture
+    End Sub
+
+    ''' <summary>
+    ''' A station's server search (frmStationConfig: LDSRVPROBE broadcast on UDP 24544, answer
+    ''' LDSRVRESP) is answered by the started service with this server's shared folder and SQL server.
+    ''' </summary>
+    <Fact>
+    Public Sub TheServerProbeOfAStationIsAnsweredWithThisServersSettings()
+        Dim Probe As Guid = Guid.NewGuid
+        Dim Answers As New Concurrent.ConcurrentQueue(Of String)
+        NetworkComms.AppendGlobalIncomingPacketHandler(Of String)("LDSRVRESP", Sub(Header, Connection, Text) Answers.Enqueue(Text))
+        Dim Listeners As List(Of ConnectionListenerBase) = Connection.StartListening(ConnectionType.UDP, New IPEndPoint(IPAddress.Any, 24544), False)
+        Try
+            Dim Mine As String() = Nothing
+            Dim Until As Date = Now.AddSeconds(40)
+            Do While Mine Is Nothing AndAlso Now < Until
+                UDPConnection.SendObject(Of Object)("LDSRVPROBE", Probe.ToString() & "|" & Environment.MachineName, New IPEndPoint(IPAddress.Broadcast, 24544))
+                Threading.Thread.Sleep(1000)
+                Mine = Answers.Select(Function(a) a.Split("|"c)).FirstOrDefault(Function(p) p(0) = Probe.ToString() AndAlso p(1) = _Fixture.SharedFolder)
+            Loop
+            Assert.NotNull(Mine)
+            Assert.Equal(_Fixture.ServerName, Mine(3))
+            Assert.Equal("True", Mine(7))
+        Finally
+            Connection.StopListening(Listeners)
+            NetworkComms.RemoveGlobalIncomingPacketHandler("LDSRVRESP")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A deposit a kiosk completed for a resident is posted to the resident's account by the
+    ''' service's minute work (every sixth ten-second tick) and marked posted.
+    ''' </summary>
+    <Fact>
+    Public Sub TheMinuteWorkPostsACompletedKioskDepositToTheResident()
+        _Fixture.LogIn()
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("KIOSK1", FinancialEntity.EntityGroupEnum.Resident, 0)
+        Dim Deposit As New KioskTransaction
+        Deposit.EntityID = Resident.EntityID
+        Deposit.ReceiptNumber = "R100"
+        Deposit.Type = KioskTransaction.TransactionType.CashDeposit
+        Deposit.Amount = 2500
+        Deposit.DatePosted = Date.Now
+        Deposit.GUID = Guid.NewGuid.ToString
+        Deposit.IsComplete = True
+        Deposit.DBNew()
+
+        Dim Posted As New KioskTransactionList
+        Dim Until As Date = Date.Now.AddSeconds(150)
+        Do
+            Threading.Thread.Sleep(2000)
+            Posted.DBFind(True, KioskTransactionList.DBFindEnum.ByGUID, Deposit.GUID)
+        Loop Until Posted.Item(0).IsPosted OrElse Date.Now > Until
+        Assert.True(Posted.Item(0).IsPosted)
+        Dim Residents As New FinancialEntityList
+        Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Resident.EntityID, Nothing, Nothing)
+        Assert.Equal(2500, Residents.Item(0).GetPrimaryAccountBalance())
+    End Sub
+
+End Class
