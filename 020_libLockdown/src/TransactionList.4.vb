@@ -689,6 +689,13 @@ Partial Public Class TransactionList
                     .AddSelectParameter("TransactionType", Transaction.TransactionType.PeriodClose)
                     .DBSelectQuery(ClearRecords, _ds, Adapter)
 
+                Case DBFindEnum.EntityMoneyReceipts
+                    ' The money received into the account (Value1 is its EntityID), not voided.
+                    .AddSelectParameter("PrimaryEntityID", Value1)
+                    .AddSelectParameter("TransactionType", Transaction.TransactionType.Add)
+                    .AddSelectParameter("IsVoided", 0)
+                    .DBSelectQuery(ClearRecords, _ds, Adapter)
+
                 Case Else
                     If Not DBFindSingle(ClearRecords, Type, Value1, Adapter) Then Throw New Exception("Unhandled Multiple Parameter Database Query")
             End Select

@@ -162,13 +162,24 @@ Partial Public Class TransactionList
                 db.DBSelectQuery(ClearRecords, _ds, Adapter)
                 Return True
 
+            Case DBFindEnum.RegisterChecks_RecUC
+                ' The check register's outstanding checks (uncleared, unvoided), of the bank account
+                ' Value when it is not 0, which its reconcile view lists.
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Check)
+                db.AddSelectParameter("IsCleared", 0)
+                db.AddSelectParameter("IsVoided", 0)
+                If CLng(Value) <> 0 Then db.AddSelectParameter("BankAccountID", Value)
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
+
             Case DBFindEnum.AllChecks, DBFindEnum.MoneyCounts, DBFindEnum.CustomerInvoicesAllPosted, DBFindEnum.AllTransactions, DBFindEnum.TransactionsByTypeEntityDate, DBFindEnum.ByBondPaymentDate,
-                 DBFindEnum.AllCashDisbursements
+                 DBFindEnum.AllCashDisbursements, DBFindEnum.AllDeposits
                 ' Searches over a period: the date bounds (and user, if any) are staged by the
                 ' DBFind overload the caller used, and Value is 0 or a transaction type.
                 Select Case Type
                     Case DBFindEnum.AllChecks : db.AddSelectParameter("TransactionType", Transaction.TransactionType.Check)
                     Case DBFindEnum.AllCashDisbursements : db.AddSelectParameter("TransactionType", Transaction.TransactionType.CashDisbursement)
+                    Case DBFindEnum.AllDeposits : db.AddSelectParameter("TransactionType", Transaction.TransactionType.Deposit)
                     Case DBFindEnum.MoneyCounts : db.AddSelectParameter("TransactionType", Transaction.TransactionType.MoneyCount)
                     Case DBFindEnum.CustomerInvoicesAllPosted
                         db.AddSelectParameter("TransactionType", Transaction.TransactionType.CustomerInvoice)
@@ -224,6 +235,7 @@ Partial Public Class TransactionList
 
             Case DBFindEnum.ByCreditOrigTransID : ByField = "CreditOrigTransID"
             Case DBFindEnum.ACHByBankAccountID : ByField = "BankAccountID" : ItemType = Transaction.TransactionType.ACH
+            Case DBFindEnum.AllDepositsByBankAccountID : ByField = "BankAccountID" : ItemType = Transaction.TransactionType.Deposit
             Case DBFindEnum.ComboTransactionsByComboType : ByField = "AddType" : ItemType = Transaction.TransactionType.ComboTransaction
             Case DBFindEnum.BondsByGuid : ByField = "GUIDReference" : ItemType = Transaction.TransactionType.Bond
             Case DBFindEnum.BankInterestDistributionForBankAccountID : ByField = "BankAccountID" : ItemType = Transaction.TransactionType.BankInterest

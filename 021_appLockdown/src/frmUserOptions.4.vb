@@ -879,8 +879,9 @@ Partial Public Class frmUserOptions
             'Automatic Debt Writeoffs
             GlobalSettings.UserOptions.AutomaticDebtWriteoffOnRelease = chkAutoDebtWriteoffAtRelease.Checked
 
-            ' Release type in tranaction window
-            GlobalSettings.UserOptions.DefaultReleaseType = CType(cmbDefaultReleaseType.SelectedItem.DataValue, Transaction.ReleaseType)
+            ' Release type in tranaction window; with no item selected (a saved default the list
+            ' does not offer) the saved default stays.
+            If cmbDefaultReleaseType.SelectedItem IsNot Nothing Then GlobalSettings.UserOptions.DefaultReleaseType = CType(cmbDefaultReleaseType.SelectedItem.DataValue, Transaction.ReleaseType)
 
             'Positive Pay RIV
             GlobalSettings.UserOptions.PositivePayRiversideRegionalAreaCode = txtPPAreaCode.Text

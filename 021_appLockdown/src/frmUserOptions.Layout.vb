@@ -27,6 +27,10 @@ Partial Public Class frmUserOptions
             _layoutControls(c.Name) = c
         Next
         _layoutControls(chkTALSALIADebitTimeEnabled.Name) = chkTALSALIADebitTimeEnabled
+        ' The designer's list of the number of tax rates (UserOptions has four), which Load selects from.
+        For n As Integer = 1 To 4
+            cmbNumTaxRates.Items.Add(n, n.ToString)
+        Next
 
         SuspendLayout()
         Text = "Options"

@@ -443,7 +443,8 @@ Partial Public Class ucResBalancePrinting
             cmbManualRestrictions.Items.Add(gr)
         Next
 
-        cmbManualRestrictions.SelectedIndex = 0
+        ' A site with no manual restrictions leaves the list empty and nothing chosen.
+        If cmbManualRestrictions.Items.Count > 0 Then cmbManualRestrictions.SelectedIndex = 0
 
     End Sub
 

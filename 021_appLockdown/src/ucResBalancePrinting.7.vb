@@ -69,6 +69,8 @@ Partial Public Class ucResBalancePrinting
 
     ''' <summary>A date typed in by hand clears the quick date choice and moves every report's dates.</summary>
     Private Sub dtDates_ValueChanged(sender As Object, e As EventArgs) Handles dtStartDate.ValueChanged, dtEndDate.ValueChanged
+        ' The designer sets the dates before Start has filled the quick dates: nothing to move yet.
+        If cmbQuickDates.Items.Count = 0 Then Exit Sub
         If _bSettingQuickDate = False AndAlso _bLoading = False Then cmbQuickDates.SelectedIndex = 0
         If IsDate(dtStartDate.Value) AndAlso IsDate(dtEndDate.Value) Then UpdateDates(dtStartDate.Value, dtEndDate.Value)
     End Sub

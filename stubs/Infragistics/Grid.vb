@@ -1883,6 +1883,18 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             Dim cell As UltraGridCell = CellAt(e.RowIndex, e.ColumnIndex)
             If cell IsNot Nothing Then RaiseEvent AfterCellUpdate(Me, New CellEventArgs(cell))
         End Sub
+        ''' <summary>A byte column whose value is no picture (a row version) shows an empty cell instead of failing the paint.</summary>
+        Protected Overrides Sub OnCellFormatting(e As DataGridViewCellFormattingEventArgs)
+            MyBase.OnCellFormatting(e)
+            If Not e.FormattingApplied AndAlso TypeOf e.Value Is Byte() AndAlso TypeOf MyBase.Columns(e.ColumnIndex) Is DataGridViewImageColumn Then
+                Try
+                    e.Value = Image.FromStream(New IO.MemoryStream(DirectCast(e.Value, Byte())))
+                Catch ex As ArgumentException
+                    e.Value = Nothing
+                End Try
+                e.FormattingApplied = True
+            End If
+        End Sub
         Protected Overrides Sub OnDataError(displayErrorDialogIfNoHandler As Boolean, e As DataGridViewDataErrorEventArgs)
             Dim d As New CellDataErrorEventArgs()
             RaiseEvent CellDataError(Me, d)

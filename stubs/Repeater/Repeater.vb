@@ -88,7 +88,6 @@ Public Class RequestRepeater
 
             Do
                 Dim message As String = reader.ReadString
-                Console.Error.WriteLine("DBG " & key & " " & isConnector & ": " & message)
                 Dim parts As String() = message.Split(";"c)
                 If parts.Length < 2 Then Continue Do
                 If parts(0) = "REQUEST" Then

@@ -31,6 +31,9 @@ Public Class PhoneCallBalanceTests
         ' The connector serves the site's first inventory location; orders are sales to the default sale fund.
         OpenSite.OpenEntity("Commissary", FinancialEntity.EntityGroupEnum.Inventory, 0)
         Dim sales As FinancialEntity = OpenSite.OpenEntity("Commissary Sales", FinancialEntity.EntityGroupEnum.SiteFund, 0)
+        ' The site funds cache (FinancialEntityList.DBFindEnum.SiteFunds) lists the funds of sub group DebitAgency.
+        sales.ResidentSubGroup = CType(FinancialEntity.FundSubGroups.DebitAgency, FinancialEntity.ResidentSubGroups)
+        sales.DBUpdate()
         ' The connector's service user (config.ini names none, so the default), with the password the connector logs in with and a facility.
         Dim facility As Facility = New FacilityList().NewFacility
         facility.Name = "Main Facility"
@@ -82,7 +85,6 @@ Public Class PhoneCallBalanceTests
             Assert.Matches("PLAY \d+ \S*E31\.wav", events)
         Finally
             If eng IsNot Nothing Then eng.Stop()
-            For Each f As String In Directory.GetFiles(_Dir) : File.Copy(f, "/tmp/h2/H20/last/" & Path.GetFileName(f), True) : Next 'DBGX
             Environment.SetEnvironmentVariable("CTI32_SCRIPT", Nothing)
             Environment.SetEnvironmentVariable("CTI32_LOG", Nothing)
             repeater.Stop()
@@ -101,7 +103,11 @@ Public Class PhoneCallBalanceTests
             Using requestor As New PhoneSystemRequestor
                 requestor.SiteCode = "4711"
                 requestor.ConnectToServer()
-                If requestor.IsFacilityConnected() Then Return True
+                Try
+                    If requestor.IsFacilityConnected() Then Return True
+                Catch ex As NullReferenceException
+                    ' A slow answer makes the requestor log its retry to a call line, and it has none here.
+                End Try
             End Using
             Thread.Sleep(500)
         End While

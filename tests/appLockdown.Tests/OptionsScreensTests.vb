@@ -1,0 +1,189 @@
+Imports Infragistics.Win.UltraWinTabControl
+Imports Infragistics.Win.UltraWinToolbars
+
+''' <summary>
+''' The options dialogs and the security around them, opened from the main window's Program menu
+''' (issue 15): the user options and the admin options with their tabs filled, an option saved on the
+''' form and read back by UserOptions, and the administrator's right that guards the options.
+''' </summary>
+<Collection("Program")>
+Public Class OptionsScreensTests
+
+    Public Sub New(ByVal Program As ProgramFixture)
+    End Sub
+
+    ''' <summary>
+    ''' The main window shown, with a way to close it without its exit question.
+    ''' </summary>
+    Friend Shared Function OpenMainWindow() As Form1
+        Dim MainForm As New Form1
+        TFGlobals.MainForm = MainForm
+        MainForm.Show()
+        Application.DoEvents()
+        Return MainForm
+    End Function
+
+    Friend Shared Sub CloseMainWindow(ByVal MainForm As Form1)
+        GetType(Form1).GetField("_bImmediateClose", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(MainForm, True)
+        MainForm.Close()
+        MainForm.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Clicks the menu item of the main window's tool with this key, as the user does.
+    ''' </summary>
+    Friend Shared Sub ClickTool(ByVal MainForm As Form1, ByVal Key As String)
+        Dim Menu As MenuStrip = MainForm.Controls.Find("_Form1_Toolbars_Dock_Area_Top", True).Single().Controls.OfType(Of MenuStrip).Single()
+        Dim Items As New List(Of ToolStripItem)
+        Dim Walk As Action(Of ToolStripItemCollection) = Nothing
+        Walk = Sub(c)
+                   For Each i As ToolStripItem In c
+                       Items.Add(i)
+                       If TypeOf i Is ToolStripMenuItem Then Walk(DirectCast(i, ToolStripMenuItem).DropDownItems)
+                   Next
+               End Sub
+        Walk(Menu.Items)
+        Items.First(Function(i) TypeOf i.Tag Is ToolBase AndAlso DirectCast(i.Tag, ToolBase).Key = Key).PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' Runs Click; once a modal dialog of type T shows, Inspect runs on it and the dialog is closed
+    ''' (unless Inspect closed it). Any other dialog that stays open (a message) is closed and
+    ''' reported. Returns whether the dialog showed.
+    ''' </summary>
+    Friend Shared Function WithDialog(Of T As Form)(ByVal Click As Action, ByVal Inspect As Action(Of T), Optional ByVal Shot As String = Nothing) As Boolean
+        Dim Seen As Boolean = False, Ticks As Integer = 0
+        Dim Fault As Exception = Nothing, Others As New List(Of String)
+        Dim Watch As New Timer With {.Interval = 250}
+        AddHandler Watch.Tick,
+            Sub()
+                Ticks += 1
+                Dim Dialog As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible)
+                If Dialog IsNot Nothing AndAlso Not Seen Then
+                    Seen = True
+                    Application.DoEvents()
+                    Try
+                        If Shot IsNot Nothing Then Screenshot(Dialog, Shot)
+                        Inspect(Dialog)
+                    Catch ex As Exception
+                        Fault = ex
+                    End Try
+                    If Dialog.Visible Then Dialog.Close()
+                ElseIf Ticks > 80 Then
+                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                        If f.Modal Then Others.Add(f.Text & ": " & DialogText(f)) : f.Close()
+                    Next
+                End If
+            End Sub
+        Watch.Start()
+        Try
+            Click()
+        Finally
+            Watch.Stop()
+            Watch.Dispose()
+        End Try
+        If Fault IsNot Nothing Then Throw New Xunit.Sdk.XunitException(Fault.ToString())
+        If Others.Count > 0 Then Throw New Xunit.Sdk.XunitException("Other dialogs showed: " & String.Join(" | ", Others))
+        Return Seen
+    End Function
+
+    ''' <summary>
+    ''' The text a message box shows (Mono's message box draws it itself) or a dialog's captions.
+    ''' </summary>
+    Private Shared Function DialogText(ByVal f As Form) As String
+        Dim Message As Reflection.FieldInfo = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        If Message IsNot Nothing Then Return CStr(Message.GetValue(f))
+        Return f.GetType().Name & " " & String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text))
+    End Function
+
+    ''' <summary>
+    ''' A picture of the display (set SCREENSHOTS to a folder to have them).
+    ''' </summary>
+    Friend Shared Sub Screenshot(ByVal Window As Control, ByVal Name As String)
+        Dim Folder As String = Environment.GetEnvironmentVariable("SCREENSHOTS")
+        If String.IsNullOrEmpty(Folder) Then Exit Sub
+        Window.Refresh()
+        Application.DoEvents()
+        Process.Start(New ProcessStartInfo("import", "-window root " & Path.Combine(Folder, Name & ".png")) With {.UseShellExecute = False}).WaitForExit()
+    End Sub
+
+    Private Shared Sub AssertTabsFilled(ByVal Dialog As Form)
+        Dim Tabs As UltraTabControl = Dialog.Controls.Find("UltraTabControl1", True).OfType(Of UltraTabControl).First()
+        Assert.True(Tabs.Tabs.Count > 1)
+        For Each Tab As UltraTab In Tabs.Tabs
+            If Tab.Visible AndAlso Tab.TabPage IsNot Nothing Then Assert.True(Tab.TabPage.Controls.Count > 0, "Tab " & Tab.Text & " is empty")
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub OptionsAndAdminOptionsOpenFromProgramMenuWithTabsFilled()
+        Dim MainForm As Form1 = OpenMainWindow()
+        Try
+            Assert.True(WithDialog(Of frmUserOptions)(Sub() ClickTool(MainForm, "Options"), AddressOf AssertTabsFilled, "UserOptions"))
+            Assert.True(WithDialog(Of frmAdminOptions)(Sub() ClickTool(MainForm, "DatabaseOptions"), AddressOf AssertTabsFilled, "AdminOptions"))
+        Finally
+            CloseMainWindow(MainForm)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub OptionChangedOnTheFormAndSavedIsReadBackByUserOptions()
+        Dim Options As UserOptions = Globals.GlobalSettings.UserOptions
+        Dim Before As Boolean = Options.DisplayTransactionEntryTopMost
+        Dim MainForm As Form1 = OpenMainWindow()
+        Try
+            Assert.True(WithDialog(Of frmUserOptions)(Sub() ClickTool(MainForm, "Options"),
+                Sub(Dialog)
+                    Dim Box As CheckBox = Dialog.Controls.Find("chkDisplayTransTopMost", True).OfType(Of CheckBox).First()
+                    Assert.Equal(Before, Box.Checked)
+                    Box.Checked = Not Before
+                    Dialog.Controls.Find("cmdSave", True).OfType(Of Button).First().PerformClick()
+                End Sub))
+            ' Read back as UserOptions reads it, and as the registry holds it in the database.
+            Assert.Equal(Not Before, Options.DisplayTransactionEntryTopMost)
+            Assert.Equal((Not Before).ToString(), CStr(Globals.GlobalSettings.Database.SQLScalar("SELECT Value FROM Registry WHERE Name = @Name", {New System.Data.SqlClient.SqlParameter("@Name", "DispTransEntTop")})))
+        Finally
+            Options.DisplayTransactionEntryTopMost = Before
+            CloseMainWindow(MainForm)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub EachProgramAndHelpEntryOpensItsScreen()
+        Dim Window As New ScreenEntries
+        Try
+            Dim Failed As List(Of String) = Window.Failures({
+                "M|Users|frmUsers", "M|UserReports|ucUserReports", "M|Preferences|frmUserPreferences",
+                "M|Password|frmPasswordEdit", "M|About Lockdown|frmAbout"})
+            Assert.True(Failed.Count = 0, String.Join(vbLf, Failed))
+        Finally
+            Window.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UserWithoutAdministratorRightIsRefusedTheOptions()
+        Dim Admin As User = Globals.GlobalSettings.CurrentUser
+        Dim Clerk As New User
+        Clerk.UserName = "NOADMIN"
+        Clerk.FirstName = "Plain"
+        Clerk.LastName = "Clerk"
+        Clerk.Password = "Secret#2026"
+        Clerk.IsActive = True
+        Clerk.DBNew(Nothing)
+        Dim MainForm As Form1 = OpenMainWindow()
+        Try
+            Dim PressF12 As Action = Sub() MainForm.GetType().GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(MainForm, {New KeyEventArgs(Keys.F12)})
+            Globals.GlobalSettings.CurrentUser = Clerk
+            Assert.False(WithDialog(Of frmUserOptions)(PressF12, Sub(d)
+                                                                 End Sub))
+            Globals.GlobalSettings.CurrentUser = Admin
+            Assert.True(WithDialog(Of frmUserOptions)(PressF12, Sub(d)
+                                                                End Sub))
+        Finally
+            Globals.GlobalSettings.CurrentUser = Admin
+            CloseMainWindow(MainForm)
+        End Try
+    End Sub
+
+End Class

@@ -1,0 +1,90 @@
+Imports System.Reflection
+Imports Infragistics.Win.UltraWinExplorerBar
+
+''' <summary>
+''' The resident and transaction areas of the main window: the resident account screen opened
+''' from the explorer bar for a resident the test made, money received on it through its own
+''' Receive Money dialog, and each menu and explorer entry of both areas opening its screen.
+''' </summary>
+<Collection("Program")>
+Public Class ResidentScreenTests
+
+    Public Sub New(ByVal Program As ProgramFixture)
+    End Sub
+
+    <Fact>
+    Public Sub ReceivingMoneyOnTheResidentScreenRaisesTheBalance()
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("RCV" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 1000)
+        Dim Window As New ScreenEntries
+        Try
+            ScreenEntries.ClickItem(Window.MainForm, MainWindowTests.Find(Of UltraExplorerBar)(Window.MainForm, "UltraExplorerBar1"), "EditInmate")
+            Dim Screen As ucInmate = DirectCast(Window.TopScreen(), ucInmate)
+            Assert.True(Screen IsNot Nothing, Window.WhyNot("ucInmate"))
+            ' The account as the screen's find box hands it on (its AccountSelected, committed).
+            GetType(ucInmate).GetMethod("UcInmateFindDropdown1_InmateSelected", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Screen, {Resident, True})
+            Assert.Equal(Resident.EntityID, Screen.Inmate.EntityID)
+
+            ' The Receive Money dialog takes $25.00 cash and is saved as its Save button does.
+            Dim Saved As Boolean = False
+            Dim Waited As Integer = 0
+            Window.OnDialog = Function(f As Form)
+                                  If TypeOf f Is frmAdd AndAlso Not Saved Then
+                                      Saved = True
+                                      Dim Entry As ucAdd = MainWindowTests.Find(Of ucAdd)(f, "UcAdd1")
+                                      Entry.Amount = 2500
+                                      Entry.Comment = "Family deposit"
+                                      Dim Save As Button = MainWindowTests.Find(Of Button)(f, "cmdSave")
+                                      f.BeginInvoke(New Action(AddressOf Save.PerformClick))
+                                      Return True
+                                  End If
+                                  ' The saved dialog closes itself; one still open after 3 s is closed.
+                                  Waited += 1
+                                  Return TypeOf f Is frmAdd AndAlso Waited < 20
+                              End Function
+            Window.Watch(Sub() ScreenEntries.ClickItem(Screen, MainWindowTests.Find(Of UltraExplorerBar)(Screen, "UltraExplorerBar1"), "Receive Money"))
+            Assert.True(Saved)
+            Assert.Equal(3500, Resident.GetPrimaryAccountBalance(OpenSite.Bank.BankAccountID))
+
+            Dim Receipts As New TransactionList
+            Receipts.DBFind(True, TransactionList.DBFindEnum.EntityMoneyReceipts, Resident.EntityID)
+            Assert.True(Receipts.Cast(Of Transaction).Any(Function(t) t.WriteAmount = 2500))
+        Finally
+            Window.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub EachResidentAndTransactionEntryOpensItsScreen()
+        Dim Window As New ScreenEntries
+        Try
+            Dim Failed As List(Of String) = Window.Failures({
+                "E|EditInmate|ucInmate", "M|Resident Accounts|ucInmate",
+                "E|ResidentHousing|ucResHousing", "M|Resident Housing|ucResHousing",
+                "M|Merge Accounts|frmResidentMerge",
+                "M|PerDiemInvoicing|ucPerDiemReports",
+                "M|Groups|ucPropertyGroups", "M|Property|ucResidentProperty",
+                "M|PropertyLocations|frmPropertyLocationEdit", "M|Property Kits|frmPropertyKitsEdit",
+                "M|JobEdit|ucResidentJobEdit", "M|Job Assignment|ucJobAssignments",
+                "M|Resident Jobs|ucResidentJobs", "M|Worker Pay|ucSimpleWorkerPayment",
+                "M|SmartCardInquiry|frmResidentSmartCard", "M|Found Card|frmResidentSmartCard",
+                "M|EditWRDeductions|frmDeductionRuleList", "M|Employers|ucEmployers",
+                "M|WRPayments|ucWorkReleasePayment", "M|WorkReleaseSchedule|ucWorkReleaseSchedule",
+                "E|Billing|frmInmateBill", "M|Billing|frmInmateBill",
+                "E|Fix Mistakes|ucVoidTransaction", "M|Fix Mistakes|ucVoidTransaction",
+                "E|Receive Money|frmAdd", "M|Receive Money|frmAdd",
+                "E|Receive And Bill|frmAdd", "M|Receive And Bill|frmAdd",
+                "E|Write Checks|frmInmateCheck", "M|Write Checks|frmInmateCheck",
+                "M|Debt Write-off|ucDebtWriteoff",
+                "M|Forfeiture Disbursement|ucAccountForfeitureDisbursement",
+                "M|Debt Collection|ucResidentDebtCollectionList", "M|Group Billing|ucBillGroup",
+                "M|Group Money Receipt|ucGroupReceipt", "M|Group Pay|ucGroupPay",
+                "M|Release Group|ucReleaseGroup2", "M|Group Restriction Assign|ucRestrictGroup",
+                "M|Mass Credit|frmMassCredit",
+                "M|Edit Tags|frmTagEdit", "M|Tag Remittance|ucTagSweep", "M|Tag Transactions|ucTransactionTagging"})
+            Assert.True(Failed.Count = 0, String.Join(vbLf, Failed))
+        Finally
+            Window.Close()
+        End Try
+    End Sub
+
+End Class
