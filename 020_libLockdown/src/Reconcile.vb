@@ -175,7 +175,7 @@ Public Class Reconcile
 		End If
 		db.AddSelectParameter("BankAccountID", BankAccountID)
 		db.AddSelectParameter("ReconcileID", 0)
-		db.AddSelectParameter("TransactionType", CheckTypes & "," & DepositTypes, SearchParameter.ParamTestEnum.InList)
+		db.AddSelectParameter("TransactionType", "(" & CheckTypes & "," & DepositTypes & ")", SearchParameter.ParamTestEnum.InList)
 		db.AddSelectParameter("DatePosted", StatementDate.Date.AddDays(1), SearchParameter.ParamTestEnum.LessThan)
 		db.DBSelectQuery(False, _Transactions.BaseDataset, da)
 		Return _Transactions

@@ -1333,9 +1333,13 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             MultiSelect = False
             BackgroundColor = SystemColors.Window
         End Sub
+        ''' <summary>A data source set while the designer initializes is bound at EndInit, once the designer's bands are in.</summary>
+        Private _initializing As Boolean
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            _initializing = True
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            _initializing = False
             ApplyOverride()
             RebindIfPending()
         End Sub
@@ -1362,6 +1366,10 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             Set(value As Object)
                 _source = value
                 _member = ""
+                If _initializing Then
+                    _rebindPending = True
+                    Return
+                End If
                 DataBind()
             End Set
         End Property
@@ -1669,6 +1677,11 @@ Namespace Global.Infragistics.Win.UltraWinGrid
                 cell.OriginalValueStore = value
                 Return
             End If
+            ' A value of another type (a number given as text) is converted to the column's type, as the grid's editors do.
+            Dim bound As PropertyDescriptor = If(v.OwningRow.DataBoundItem Is Nothing OrElse v.OwningColumn Is Nothing OrElse v.OwningColumn.DataPropertyName = "", Nothing, TypeDescriptor.GetProperties(v.OwningRow.DataBoundItem).Find(v.OwningColumn.DataPropertyName, True))
+            Dim t As Type = If(bound IsNot Nothing, bound.PropertyType, v.ValueType)
+            If t IsNot Nothing Then t = If(System.Nullable.GetUnderlyingType(t), t)
+            If t IsNot Nothing AndAlso Not t.IsEnum AndAlso GetType(IConvertible).IsAssignableFrom(t) AndAlso TypeOf value Is IConvertible AndAlso Not TypeOf value Is DBNull AndAlso Not t.IsInstanceOfType(value) Then value = Convert.ChangeType(value, t)
             Dim e As New BeforeCellUpdateEventArgs(cell, value)
             RaiseEvent BeforeCellUpdate(Me, e)
             If e.Cancel Then Return
@@ -1883,7 +1896,7 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             Dim cell As UltraGridCell = CellAt(e.RowIndex, e.ColumnIndex)
             If cell IsNot Nothing Then RaiseEvent AfterCellUpdate(Me, New CellEventArgs(cell))
         End Sub
-        ''' <summary>A byte column whose value is no picture (a row version) shows an empty cell instead of failing the paint.</summary>
+        ''' <summary>A byte column whose value is no picture (a row version) shows an empty cell, and an enum value with no member its number, instead of failing the paint.</summary>
         Protected Overrides Sub OnCellFormatting(e As DataGridViewCellFormattingEventArgs)
             MyBase.OnCellFormatting(e)
             If Not e.FormattingApplied AndAlso TypeOf e.Value Is Byte() AndAlso TypeOf MyBase.Columns(e.ColumnIndex) Is DataGridViewImageColumn Then
@@ -1892,6 +1905,10 @@ Namespace Global.Infragistics.Win.UltraWinGrid
                 Catch ex As ArgumentException
                     e.Value = Nothing
                 End Try
+                e.FormattingApplied = True
+            ElseIf Not e.FormattingApplied AndAlso e.Value IsNot Nothing AndAlso e.Value.GetType.IsEnum AndAlso Not [Enum].IsDefined(e.Value.GetType, e.Value) Then
+                ' An enum value with no member of its own shows as its number instead of failing the paint.
+                e.Value = e.Value.ToString
                 e.FormattingApplied = True
             End If
         End Sub

@@ -139,9 +139,13 @@ Public Class OptionsScreensTests
                     Box.Checked = Not Before
                     Dialog.Controls.Find("cmdSave", True).OfType(Of Button).First().PerformClick()
                 End Sub))
-            ' Read back as UserOptions reads it, and as the registry holds it in the database.
+            ' Read back as UserOptions reads it, and as the registry holds it in the database: saved
+            ' site wide for all users, the name is assigned the Global priority, the one GetSettingDB
+            ' reads, and its row stands at that priority with no scope ID.
             Assert.Equal(Not Before, Options.DisplayTransactionEntryTopMost)
-            Assert.Equal((Not Before).ToString(), CStr(Globals.GlobalSettings.Database.SQLScalar("SELECT Value FROM Registry WHERE Name = @Name", {New System.Data.SqlClient.SqlParameter("@Name", "DispTransEntTop")})))
+            Assert.Equal(CInt(clDatabase.Registry.Priority.Global), CInt(Globals.GlobalSettings.Database.SQLScalar("SELECT Priority FROM RegPriorityAssignments WHERE Name = @Name", {New System.Data.SqlClient.SqlParameter("@Name", "DispTransEntTop")})))
+            Assert.Equal((Not Before).ToString(), CStr(Globals.GlobalSettings.Database.SQLScalar("SELECT Value FROM Registry WHERE Name = @Name AND Priority = @Priority AND ID = @ID",
+                {New System.Data.SqlClient.SqlParameter("@Name", "DispTransEntTop"), New System.Data.SqlClient.SqlParameter("@Priority", CInt(clDatabase.Registry.Priority.Global)), New System.Data.SqlClient.SqlParameter("@ID", 0)})))
         Finally
             Options.DisplayTransactionEntryTopMost = Before
             CloseMainWindow(MainForm)

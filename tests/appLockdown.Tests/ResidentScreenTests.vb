@@ -60,7 +60,7 @@ Public Class ResidentScreenTests
             Dim Failed As List(Of String) = Window.Failures({
                 "E|EditInmate|ucInmate", "M|Resident Accounts|ucInmate",
                 "E|ResidentHousing|ucResHousing", "M|Resident Housing|ucResHousing",
-                "M|Merge Accounts|frmResidentMerge",
+                "M|Merge Accounts|frmResidentMerge", "M|Restrictions|ucRestriction", "E|PreBooking|frmPreBookingMerge",
                 "M|PerDiemInvoicing|ucPerDiemReports",
                 "M|Groups|ucPropertyGroups", "M|Property|ucResidentProperty",
                 "M|PropertyLocations|frmPropertyLocationEdit", "M|Property Kits|frmPropertyKitsEdit",
@@ -75,7 +75,8 @@ Public Class ResidentScreenTests
                 "E|Receive And Bill|frmAdd", "M|Receive And Bill|frmAdd",
                 "E|Write Checks|frmInmateCheck", "M|Write Checks|frmInmateCheck",
                 "M|Debt Write-off|ucDebtWriteoff",
-                "M|Forfeiture Disbursement|ucAccountForfeitureDisbursement",
+                "M|Forfeiture Collection|ucResidentForfeiture", "M|Forfeiture Disbursement|ucAccountForfeitureDisbursement",
+                "M|Create Giftcard Transaction|frmGetInfo",
                 "M|Debt Collection|ucResidentDebtCollectionList", "M|Group Billing|ucBillGroup",
                 "M|Group Money Receipt|ucGroupReceipt", "M|Group Pay|ucGroupPay",
                 "M|Release Group|ucReleaseGroup2", "M|Group Restriction Assign|ucRestrictGroup",

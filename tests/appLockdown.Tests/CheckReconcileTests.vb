@@ -1,0 +1,60 @@
+Imports System.Reflection
+Imports Infragistics.Win.UltraWinGrid
+
+''' <summary>
+''' A bank statement reconciled on the check register (issue 14): the checks ticked on the
+''' statement are saved cleared on it, the others stay outstanding.
+''' </summary>
+<Collection("Program")>
+Public Class CheckReconcileTests
+
+    Public Sub New(ByVal Program As ProgramFixture)
+    End Sub
+
+    Private Shared Function Field(Of T)(ByVal Owner As Object, ByVal Name As String) As T
+        Return DirectCast(Owner.GetType().GetProperty(Name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(Owner), T)
+    End Function
+
+    ''' <summary>Whether the check is saved cleared, and the statement it is cleared on.</summary>
+    Private Shared Function Cleared(ByVal CheckNumber As Long) As Object()
+        Return {CBool(Globals.GlobalSettings.Database.SQLScalar("SELECT IsCleared FROM Transactions WHERE CheckNumber = @Number", {New System.Data.SqlClient.SqlParameter("@Number", CheckNumber)})),
+                CLng(Globals.GlobalSettings.Database.SQLScalar("SELECT ReconcileID FROM Transactions WHERE CheckNumber = @Number", {New System.Data.SqlClient.SqlParameter("@Number", CheckNumber)}))}
+    End Function
+
+    <Fact>
+    Public Sub ReconcilingAStatementMarksTheTickedChecksCleared()
+        Dim Payee As FinancialEntity = OpenSite.OpenEntity("RECON1", FinancialEntity.EntityGroupEnum.Resident, 10000)
+        Payee.CheckDisbursement(Globals.GlobalSettings.Database, Nothing, "FIRST PAYEE", 7001, 2000, "", False, False, Now, Now, "", 0, 0, OpenSite.Bank.BankAccountID, False)
+        Payee.CheckDisbursement(Globals.GlobalSettings.Database, Nothing, "SECOND PAYEE", 7002, 3000, "", False, False, Now, Now, "", 0, 0, OpenSite.Bank.BankAccountID, False)
+
+        Dim Window As New ScreenEntries
+        Try
+            ' The check register as the Checkbook entry shows it; its Balance button opens the statement.
+            Dim Register As ucCheckRegister = DirectCast(Window.MainForm.DisplayStack.ShowScreen(DisplayStack.DisplayScreenEnum.CheckRegister, True), ucCheckRegister)
+            Window.Watch(Sub() Field(Of Button)(Register, "cmdReconcile").PerformClick())
+
+            ' The statement's figures; Start saves it and puts the register in reconcile mode.
+            Dim Statement As ucCheckReconcile = Field(Of ucCheckReconcile)(Register, "_ReconcileScreen")
+            Field(Of Control)(Statement, "txtStartBalance").Text = "0.00"
+            Field(Of Control)(Statement, "txtEndBalance").Text = "-20.00"
+            Window.Watch(Sub() Field(Of Button)(Statement, "cmdStart").PerformClick())
+            Assert.Same(Register, Window.TopScreen())
+
+            ' The first check is ticked on the statement (a click on its row), then saved.
+            Dim Grid As UltraGrid = Field(Of UltraGrid)(Register, "gridChecks2")
+            Dim Row As UltraGridRow = Grid.Rows.Cast(Of UltraGridRow).Single(Function(r) CLng(r.Cells("CheckNumber").Value) = 7001)
+            Grid.Selected.Rows.Clear()
+            Row.Selected = True
+            Window.Watch(Sub() Register.GetType().GetMethod("CheckClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Register, Nothing))
+            Window.Watch(Sub() Field(Of Button)(Register, "cmdSave").PerformClick())
+
+            Dim Reconciles As New ReconcileList
+            Reconciles.DBFind(ReconcileList.DBFindEnum.ByStatementDate, Today, OpenSite.Bank.BankAccountID)
+            Assert.Equal(New Object() {True, CLng(Reconciles.Item(0).ReconcileID)}, Cleared(7001))
+            Assert.Equal(New Object() {False, 0L}, Cleared(7002))
+        Finally
+            Window.Close()
+        End Try
+    End Sub
+
+End Class

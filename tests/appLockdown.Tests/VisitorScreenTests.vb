@@ -1,0 +1,88 @@
+Imports System.Reflection
+Imports Infragistics.Win.UltraWinExplorerBar
+Imports Visits = libLockdown.VisitationLogService
+
+''' <summary>
+''' The visitor screen against the visitation log stand-in (stubs/VisitationLogService), hosted
+''' here and reached through the program's VisitationLogEndpoint option.
+''' </summary>
+<Collection("Program")>
+Public Class VisitorScreenTests
+
+    Public Sub New(ByVal Program As ProgramFixture)
+    End Sub
+
+    Private Shared Function Part(ByVal Owner As Object, ByVal Name As String) As Object
+        Return Owner.GetType.GetProperty(Name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(Owner)
+    End Function
+
+    Private Shared Sub Handler(ByVal Owner As Object, ByVal Name As String)
+        Try
+            Owner.GetType.GetMethod(Name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Owner, {Owner, EventArgs.Empty})
+        Catch ex As TargetInvocationException
+            Throw ex.InnerException
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub VisitorAddedAndVisitLoggedShowInTheVisitList()
+        Dim Server As New Global.VisitationLogService.VisitationLogServer(0)
+        Dim SavedEndpoint As String = Globals.GlobalSettings.UserOptions.VisitationLogEndpoint
+        Globals.GlobalSettings.UserOptions.VisitationLogEndpoint = Server.Url
+        ' The user's facility, as the database upgrade makes it and the login screen loads it.
+        If Globals.GlobalSettings.CurrentFacility Is Nothing Then
+            Dim Facilities As New FacilityList
+            Facilities.DBFind(FacilityList.DBFindEnum.All, 0)
+            If Facilities.Count = 0 Then
+                Dim Facility As New Facility
+                Facility.Name = "Default Facility"
+                Facility.IsActive = True
+                Facility.DBNew()
+                Facilities.DBFind(FacilityList.DBFindEnum.All, 0)
+            End If
+            Globals.GlobalSettings.LoadFacilityByID(Facilities(0).FacilityID)
+        End If
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Try
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "EditVisitors"))
+            Dim Screen As ucVisitor = Assert.IsType(Of ucVisitor)(Window.TopScreen())
+
+            ' A license number the service does not know starts a new visitor.
+            Dim DL As String = "D" & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
+            Window.Watch(Sub() CType(Part(Screen, "UcVisitorFind2"), ucVisitorFind).FindVisitor(DL, True))
+            Assert.Equal(DL, Part(Screen, "txtDLNumber").Text)
+            Part(Screen, "txtFirstName").Text = "Vera"
+            Part(Screen, "txtLastName").Text = "Visitor"
+            Part(Screen, "cmbDLState").SelectedIndex = 0
+            Window.OnDialog = ReportScreenTests.Record(Seen)
+            Window.Watch(Sub() Handler(Screen, "cmdSave_Click"))
+
+            ' The visit is logged through the screen's Add Visit task and its form.
+            Dim Busy As Boolean = False
+            Window.OnDialog = Function(f As Form)
+                                  If Not TypeOf f Is frmAddVisit Then Return ReportScreenTests.Record(Seen)(f)
+                                  If Busy Then Return True
+                                  Busy = True
+                                  Part(f, "txtBadgeNumber").Text = "B17"
+                                  Part(f, "txtAreaVisiting").Text = "Pod A"
+                                  Part(f, "txtVisitPurpose").Text = "Attorney visit"
+                                  Handler(f, "cmdSave_Click")
+                                  Return True
+                              End Function
+            Window.Watch(Sub() ScreenEntries.ClickItem(Screen, MainWindowTests.Find(Of UltraExplorerBar)(Screen, "UltraExplorerBar1"), "AddVisit"))
+
+            Dim List As ucVisitList = CType(Part(Screen, "UcVisitList1"), ucVisitList)
+            Assert.True(List.Visitor IsNot Nothing AndAlso List.Visitor.VisitorID > 0 AndAlso List.Visitor.DLNumber = DL, String.Join(vbLf, Seen))
+            Dim Shown As Visits.RemoteVisits() = CType(CType(Part(List, "gridVisits"), Infragistics.Win.UltraWinGrid.UltraGrid).DataSource, Visits.RemoteVisits())
+            Dim Visit As Visits.RemoteVisits = Assert.Single(Shown)
+            Assert.Equal(List.Visitor.VisitorID, Visit.VisitorID)
+            Assert.Equal("Attorney visit", Visit.Purpose)
+        Finally
+            Window.Close()
+            Globals.GlobalSettings.UserOptions.VisitationLogEndpoint = SavedEndpoint
+            Server.Dispose()
+        End Try
+    End Sub
+
+End Class
