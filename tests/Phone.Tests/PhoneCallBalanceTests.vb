@@ -34,12 +34,8 @@ Public Class PhoneCallBalanceTests
         ' The site funds cache (FinancialEntityList.DBFindEnum.SiteFunds) lists the funds of sub group DebitAgency.
         sales.ResidentSubGroup = CType(FinancialEntity.FundSubGroups.DebitAgency, FinancialEntity.ResidentSubGroups)
         sales.DBUpdate()
-        ' The connector's service user (config.ini names none, so the default), with the password the connector logs in with and a facility.
-        Dim facility As Facility = New FacilityList().NewFacility
-        facility.Name = "Main Facility"
-        facility.IsActive = True
-        facility.DBNew()
-        Dim service As New User With {.UserName = Globals.GlobalSettings.StationConfig.ServiceUserName, .FirstName = "Phone", .LastName = "Connector", .Password = "<service-user-password>", .IsActive = True, .DefaultFacilityID = facility.FacilityID}
+        ' The connector's service user (config.ini names none, so the default), with the password the connector logs in with and the site's facility.
+        Dim service As New User With {.UserName = Globals.GlobalSettings.StationConfig.ServiceUserName, .FirstName = "Phone", .LastName = "Connector", .Password = "<service-user-password>", .IsActive = True, .DefaultFacilityID = Globals.GlobalSettings.CurrentFacility.FacilityID}
         service.DBNew(Nothing)
         ' The phone options: the site code callers key in and where the repeater listens (007 dials 127.0.0.1:80).
         With Globals.GlobalSettings.UserOptions

@@ -17,17 +17,13 @@ Public Class ServiceSiteFixture
 
     Public Sub New()
         OpenSite.Open(Database)
-        Dim Facilities As New FacilityList
-        Dim Facility As Facility = Facilities.NewFacility
-        Facility.Name = "COUNTY JAIL"
-        Facility.DBNew()
         Dim ServiceUser As New User
         ServiceUser.UserName = "Lockdown"
         ServiceUser.FirstName = "Lockdown"
         ServiceUser.LastName = "Service"
         ServiceUser.Password = "<service-user-password>"
         ServiceUser.IsActive = True
-        ServiceUser.DefaultFacilityID = Facility.FacilityID
+        ServiceUser.DefaultFacilityID = Globals.GlobalSettings.CurrentFacility.FacilityID
         For Each Flag As User.UserAccessFlag In [Enum].GetValues(GetType(User.UserAccessFlag))
             ServiceUser.SetSecurity(Flag, True)
         Next

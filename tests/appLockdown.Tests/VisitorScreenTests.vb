@@ -29,19 +29,6 @@ Public Class VisitorScreenTests
         Dim Server As New Global.VisitationLogService.VisitationLogServer(0)
         Dim SavedEndpoint As String = Globals.GlobalSettings.UserOptions.VisitationLogEndpoint
         Globals.GlobalSettings.UserOptions.VisitationLogEndpoint = Server.Url
-        ' The user's facility, as the database upgrade makes it and the login screen loads it.
-        If Globals.GlobalSettings.CurrentFacility Is Nothing Then
-            Dim Facilities As New FacilityList
-            Facilities.DBFind(FacilityList.DBFindEnum.All, 0)
-            If Facilities.Count = 0 Then
-                Dim Facility As New Facility
-                Facility.Name = "Default Facility"
-                Facility.IsActive = True
-                Facility.DBNew()
-                Facilities.DBFind(FacilityList.DBFindEnum.All, 0)
-            End If
-            Globals.GlobalSettings.LoadFacilityByID(Facilities(0).FacilityID)
-        End If
         Dim Window As New ScreenEntries
         Dim Seen As New List(Of String)
         Try

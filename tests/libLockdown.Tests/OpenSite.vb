@@ -29,18 +29,25 @@ Public Module OpenSite
         End Try
         _OpenedFor = Fixture
 
-        ' An administrator logged in, as the login screen leaves GlobalSettings.CurrentUser.
+        ' An administrator of the site's facility logged in, as the login screen leaves
+        ' GlobalSettings.CurrentUser and CurrentFacility.
+        Dim Facility As Facility = New FacilityList().NewFacility
+        Facility.Name = "COUNTY JAIL"
+        Facility.IsActive = True
+        Facility.DBNew()
         Dim Clerk As New User
         Clerk.UserName = "CLERK"
         Clerk.FirstName = "Test"
         Clerk.LastName = "Clerk"
         Clerk.Password = "Secret#2026"
         Clerk.IsActive = True
+        Clerk.DefaultFacilityID = Facility.FacilityID
         For Each Flag As User.UserAccessFlag In [Enum].GetValues(GetType(User.UserAccessFlag))
             Clerk.SetSecurity(Flag, True)
         Next
         Clerk.DBNew(Nothing)
         Globals.GlobalSettings.CurrentUser = Clerk
+        Globals.GlobalSettings.LoadFacilityByID(Facility.FacilityID)
 
         ' The site's bank account and this station's cash drawer on it, as the banking set-up screens make them.
         Dim Banks As New BankAccountList

@@ -65,12 +65,6 @@ Public Class ResidentOrderTests
         Globals.GlobalSettings.UserOptions.DefaultSaleEntityID = Fund.EntityID
         Globals.GlobalSettings.UserOptions.OnsiteCustomerID = Site.EntityID
         Globals.GlobalSettings.LoadSiteFunds()
-        ' The site's facility, the one the login then loads as the clerk's default.
-        Dim Facility As New Facility
-        Facility.Name = "Default Facility"
-        Facility.IsActive = True
-        Facility.DBNew()
-        Globals.GlobalSettings.LoadFacilityByID(Facility.FacilityID)
         Globals.GlobalSettings.LoadCustomerSites()
         Globals.GlobalSettings.LoadInventoryLocations()
         Globals.GlobalSettings.LoadSiteProducts()
