@@ -808,7 +808,7 @@ Partial Public Class LockdownService
                                             ' or less, the ArgumentException below is caught after
                                             ' the loop, so the remaining drawers are not processed
                                             ' on this tick.
-                                            Dim _CashDrawerEndCountUserID As Integer = Globals.GlobalSettings.UserOptions.GetSettingUserID("CashdrawerCountRequest", Priority.User, cd.CashDrawerID)
+                                            Dim _CashDrawerEndCountUserID As Integer = Globals.GlobalSettings.UserOptions.GetSettingUserID("CashdrawerCountRequest", Priority.CashDrawer, cd.CashDrawerID)
                                             If _CashDrawerEndCountUserID > 0 Then
 
                                                 'Stash the transactions if we want to run reports that will include these transactions in our total, but also to adjust what amount is expected.

@@ -26,10 +26,13 @@ Partial Public Class FinancialEntityList
         End If
         Select Case Type
             Case DBFindEnum.All
+                ' A group passed in Value1 (customers, inventories, residents …) narrows the find to it.
+                If IsNumeric(Value1) AndAlso CInt(Value1) > 0 Then myDB.AddSelectParameter("EntityGroup", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, _
                 myAdapter, "EntityID", 0, SearchParameter.ParamTestEnum.GreaterThan)
 
             Case DBFindEnum.AllActive
+                If IsNumeric(Value1) AndAlso CInt(Value1) > 0 Then myDB.AddSelectParameter("EntityGroup", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("EntityID", 0, SearchParameter.ParamTestEnum.GreaterThan, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
@@ -40,7 +43,7 @@ Partial Public Class FinancialEntityList
                     myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 End If
                 If CType(Value1, Integer) = FinancialEntity.EntityGroupEnum.Resident Then
-                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 End If
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
@@ -143,7 +146,7 @@ Partial Public Class FinancialEntityList
 
             Case DBFindEnum.SSNAdvanced
                 myDB.AddSelectParameter("SSN", Value1, SearchParameter.ParamTestEnum.LikeString, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.SocialSecurityID
@@ -169,7 +172,7 @@ Partial Public Class FinancialEntityList
 
             Case DBFindEnum.LastNameActiveOnly
                 myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("LastName", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
 
@@ -177,13 +180,13 @@ Partial Public Class FinancialEntityList
 
             Case DBFindEnum.LastNameAll
                 myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter, "LastName", Value1, SearchParameter.ParamTestEnum.Equal) 'get this table defined
 
 
             Case DBFindEnum.LastNameInactiveOnly
                 myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("LastName", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
@@ -192,7 +195,7 @@ Partial Public Class FinancialEntityList
                 Dim strLastName As String = Value1
                 strLastName = strLastName.Trim & "%"
                 myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("LastName", strLastName, SearchParameter.ParamTestEnum.LikeString, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
@@ -204,7 +207,7 @@ Partial Public Class FinancialEntityList
 
             Case DBFindEnum.LastNameAllLike
                 myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 Dim strName2 As String = Value1
                 strName2 = strName2.Trim & "%"
@@ -214,7 +217,7 @@ Partial Public Class FinancialEntityList
                 Dim strName2 As String = Value1
                 strName2 = strName2.Trim & "%"
                 myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("LastName", strName2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
@@ -224,7 +227,7 @@ Partial Public Class FinancialEntityList
                 Dim strName2 As String = Value1
                 strName2 = strName2.Trim & "%"
                 myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("LastName", strName2, SearchParameter.ParamTestEnum.LikeString, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
@@ -233,28 +236,28 @@ Partial Public Class FinancialEntityList
                 Dim strName2 As String = Value1
                 strName2 = strName2.Trim & "%"
                 myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter, "LastName", strName2, SearchParameter.ParamTestEnum.LikeString) 'get this table defined
 
             Case DBFindEnum.LastNameInactiveOnlyLikeMerge
                 Dim strName2 As String = Value1
                 strName2 = strName2.Trim & "%"
                 myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("LastName", strName2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.LastNameActiveOnlyFuzzy
                 myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("SoundexLastName", SoundEx(Value1), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.LastNameInactiveOnlyFuzzy
                 myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("SoundexLastName", SoundEx(Value1), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
@@ -264,7 +267,7 @@ Partial Public Class FinancialEntityList
                 Dim strlastSoundExTrim As String = strlastSoundEx.TrimEnd(New Char() {"0"c})
                 strlastSoundExTrim &= "%"
                 myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("SoundexLastName", strlastSoundExTrim, SearchParameter.ParamTestEnum.LikeString, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
@@ -275,7 +278,7 @@ Partial Public Class FinancialEntityList
                 Dim strlastSoundExTrim As String = strlastSoundEx.TrimEnd(New Char() {"0"c})
                 strlastSoundExTrim &= "%"
                 myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 Dim strName2 As String = Value1
                 strName2 = strName2.Trim & "%"
@@ -286,7 +289,7 @@ Partial Public Class FinancialEntityList
                 Dim strlastSoundExTrim As String = strlastSoundEx.TrimEnd(New Char() {"0"c})
                 strlastSoundExTrim &= "%"
                 myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("SoundexLastName", strlastSoundExTrim, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
@@ -297,7 +300,7 @@ Partial Public Class FinancialEntityList
                 Dim strlastSoundExTrim As String = strlastSoundEx.TrimEnd(New Char() {"0"c})
                 strlastSoundExTrim &= "%"
                 myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("SoundexLastName", strlastSoundExTrim, SearchParameter.ParamTestEnum.LikeString, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
@@ -307,7 +310,7 @@ Partial Public Class FinancialEntityList
                 Dim strlastSoundExTrim As String = strlastSoundEx.TrimEnd(New Char() {"0"c})
                 strlastSoundExTrim &= "%"
                 myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter, "SoundexLastName", strlastSoundExTrim, SearchParameter.ParamTestEnum.LikeString) 'get this table defined
 
             Case DBFindEnum.LastNameInactiveOnlyLikeMergeFuzzy
@@ -315,7 +318,7 @@ Partial Public Class FinancialEntityList
                 Dim strlastSoundExTrim As String = strlastSoundEx.TrimEnd(New Char() {"0"c})
                 strlastSoundExTrim &= "%"
                 myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("SoundexLastName", strlastSoundExTrim, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
@@ -412,22 +415,22 @@ Partial Public Class FinancialEntityList
                 myDB.AddSelectParameter("EntityGroup", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", "1", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 If CType(Value1, Integer) = FinancialEntity.EntityGroupEnum.Resident Then
-                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 ElseIf Value1 = FinancialEntity.EntityGroupEnum.SiteFund Then
                     myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 End If
-                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.InactiveGroup
                 myDB.AddSelectParameter("EntityGroup", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 If CType(Value1, Integer) = FinancialEntity.EntityGroupEnum.Resident Then
-                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 ElseIf Value1 = FinancialEntity.EntityGroupEnum.SiteFund Then
                     myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 End If
-                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.InactiveTodayGroup
@@ -435,7 +438,7 @@ Partial Public Class FinancialEntityList
                 myDB.AddSelectParameter("IsActive", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("DateClosed", Value2, SearchParameter.ParamTestEnum.LessThan, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 If CType(Value1, Integer) = FinancialEntity.EntityGroupEnum.Resident Then
-                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 ElseIf Value1 = FinancialEntity.EntityGroupEnum.SiteFund Then
                     myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 End If
@@ -669,7 +672,7 @@ Partial Public Class FinancialEntityList
                 myDB.AddSelectParameter("DateOpened", Value2, SearchParameter.ParamTestEnum.GreaterThan, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("DateOpened", Value3, SearchParameter.ParamTestEnum.LessThan, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 If CType(Value1, Integer) = FinancialEntity.EntityGroupEnum.Resident Then
-                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 ElseIf Value1 = FinancialEntity.EntityGroupEnum.SiteFund Then
                     myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 End If
@@ -682,7 +685,7 @@ Partial Public Class FinancialEntityList
                 myDB.AddSelectParameter("DateClosed", Value2, SearchParameter.ParamTestEnum.GreaterThan, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("DateClosed", Value3, SearchParameter.ParamTestEnum.LessThan, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 If CType(Value1, Integer) = FinancialEntity.EntityGroupEnum.Resident Then
-                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 ElseIf Value1 = FinancialEntity.EntityGroupEnum.SiteFund Then
                     myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 End If
@@ -696,7 +699,7 @@ Partial Public Class FinancialEntityList
                 myDB.AddSelectParameter("DateClosed", Value2, SearchParameter.ParamTestEnum.GreaterThan, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("DateClosed", Value3, SearchParameter.ParamTestEnum.LessThan, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 If CType(Value1, Integer) = FinancialEntity.EntityGroupEnum.Resident Then
-                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 ElseIf Value1 = FinancialEntity.EntityGroupEnum.SiteFund Then
                     myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 End If
@@ -726,7 +729,7 @@ Partial Public Class FinancialEntityList
                 myDB.AddSelectParameter("DateClosed", Value2, SearchParameter.ParamTestEnum.GreaterThan, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("DateClosed", Value3, SearchParameter.ParamTestEnum.LessThan, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT EntityID FROM Accounts WHERE Balance > 0 AND Balance < " & CDec(Value1) / 100 & " AND AccountNumber = " & CInt(AccountList.AccountType.LIAB_RESIDENT_BALANCES) & " AND SubAccountKey = " & CInt(ResidentBalanceType.ResidentBalanceTypeEnum.Main) & " AND BankAccountID = " & CLng(Value4) & " ) ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                 myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
@@ -740,7 +743,7 @@ Partial Public Class FinancialEntityList
 
             Case DBFindEnum.NameActiveOnly
                 myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("Name", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
@@ -748,12 +751,12 @@ Partial Public Class FinancialEntityList
 
             Case DBFindEnum.NameAll
                 myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter, "Name", Value1, SearchParameter.ParamTestEnum.Equal) 'get this table defined
 
             Case DBFindEnum.NameInactiveOnly
                 myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("Name", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
@@ -774,7 +777,7 @@ Partial Public Class FinancialEntityList
             Case DBFindEnum.NameAllLike
                 myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 '2013.07.25 restore the not-housed requirement for cash accounts
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 Dim strName2 As String = Value1
                 strName2 = strName2.Trim & "%"
@@ -784,7 +787,7 @@ Partial Public Class FinancialEntityList
                 Dim strName2 As String = Value1
                 strName2 = strName2.Trim & "%"
                 myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("Name", strName2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
@@ -794,7 +797,7 @@ Partial Public Class FinancialEntityList
                 Dim strName2 As String = Value1
                 strName2 = strName2.Trim & "%"
                 myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 'starts-with search on name is not useful-- changed to like-wild.
                 myDB.AddSelectParameter("Name", strName2, SearchParameter.ParamTestEnum.LikeString, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
@@ -804,28 +807,28 @@ Partial Public Class FinancialEntityList
                 Dim strName2 As String = Value1
                 strName2 = strName2.Trim & "%"
                 myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter, "Name", strName2, SearchParameter.ParamTestEnum.LikeString) 'get this table defined
 
             Case DBFindEnum.NameInactiveOnlyLikeMerge
                 Dim strName2 As String = Value1
                 strName2 = strName2.Trim & "%"
                 myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("Name", strName2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.NameActiveOnlyFuzzy
                 myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("SoundexName", SoundEx(Value1), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.NameInactiveOnlyFuzzy
                 myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("SoundexName", SoundEx(Value1), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
@@ -835,7 +838,7 @@ Partial Public Class FinancialEntityList
                 Dim strSoundExTrim As String = strSoundEx.TrimEnd(New Char() {"0"c})
                 strSoundExTrim &= "%"
                 myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("SoundexName", strSoundExTrim, SearchParameter.ParamTestEnum.LikeString, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
@@ -846,7 +849,7 @@ Partial Public Class FinancialEntityList
                 Dim strSoundExTrim As String = strSoundEx.TrimEnd(New Char() {"0"c})
                 strSoundExTrim &= "%"
                 myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 Dim strName2 As String = Value1
                 strName2 = strName2.Trim & "%"
@@ -857,7 +860,7 @@ Partial Public Class FinancialEntityList
                 Dim strSoundExTrim As String = strSoundEx.TrimEnd(New Char() {"0"c})
                 strSoundExTrim &= "%"
                 myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("SoundexName", strSoundExTrim, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
@@ -868,7 +871,7 @@ Partial Public Class FinancialEntityList
                 Dim strSoundExTrim As String = strSoundEx.TrimEnd(New Char() {"0"c})
                 strSoundExTrim &= "%"
                 myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("SoundexName", strSoundExTrim, SearchParameter.ParamTestEnum.LikeString, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
@@ -878,7 +881,7 @@ Partial Public Class FinancialEntityList
                 Dim strSoundExTrim As String = strSoundEx.TrimEnd(New Char() {"0"c})
                 strSoundExTrim &= "%"
                 myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter, "SoundexName", strSoundExTrim, SearchParameter.ParamTestEnum.LikeString) 'get this table defined
 
             Case DBFindEnum.NameInactiveOnlyLikeMergeFuzzy
@@ -886,7 +889,7 @@ Partial Public Class FinancialEntityList
                 Dim strSoundExTrim As String = strSoundEx.TrimEnd(New Char() {"0"c})
                 strSoundExTrim &= "%"
                 myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("SoundexName", strSoundExTrim, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
@@ -988,13 +991,13 @@ Partial Public Class FinancialEntityList
                 myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("DateClosed", Value2, SearchParameter.ParamTestEnum.GreaterThanOrEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 If CType(Value1, Integer) = FinancialEntity.EntityGroupEnum.Resident Then
-                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 End If
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.IsClosedAccount
                 myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 

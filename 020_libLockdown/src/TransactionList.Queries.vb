@@ -102,7 +102,15 @@ Partial Public Class TransactionList
 
             Case DBFindEnum.TransactionByGUIDReference : ByField = "GUIDReference"
             Case DBFindEnum.InvoiceTransByInvoiceID : ByField = "InvoiceID"
-            Case DBFindEnum.CashDrawerTransactionsByDrawer : ByField = "CashDrawerID"
+            Case DBFindEnum.CashDrawerTransactionsByDrawer
+                ' The drawer's cash not yet taken into a count (MoneyCountID 0), of the types a
+                ' drawer count totals.
+                db.AddSelectParameter("TransactionType", "(" & CInt(Transaction.TransactionType.Add) & "," & CInt(Transaction.TransactionType.AddReissue) & "," & CInt(Transaction.TransactionType.AddVoid) & "," & CInt(Transaction.TransactionType.CashDisbursement) & "," & CInt(Transaction.TransactionType.CashDisbursementReissue) & "," & CInt(Transaction.TransactionType.CashDisbursementVoid) & ")", ParamTestEnum.InList)
+                db.AddSelectParameter("CashDrawerID", Value)
+                db.AddSelectParameter("MoneyCountID", 0)
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
+
             Case DBFindEnum.TransactionsByJobAssignmentID : ByField = "JobAssignmentID"
             Case DBFindEnum.ByProductID_ALL : ByField = "ProductID"
             Case DBFindEnum.ByEntityID_Primary : ByField = "PrimaryEntityID"
@@ -135,6 +143,15 @@ Partial Public Class TransactionList
                 db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
                 db.AddSelectParameter("PrimaryEntityID", Value, ParamTestEnum.Equal, OrderCriteriaEnum.None, False, 1)
                 db.AddSelectParameter("SecEntityID", Value, ParamTestEnum.Equal, OrderCriteriaEnum.None, False, 1)
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
+
+            Case DBFindEnum.CurrentAndChildTransactions
+                ' The transaction of the ID first (a receipt's or release's own), then those under it.
+                db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                db.AddSelectParameter("TransactionID", Value, ParamTestEnum.Equal, OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("ParentTransactionID", Value, ParamTestEnum.Equal, OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("TransactionID", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Ascending)
                 db.DBSelectQuery(ClearRecords, _ds, Adapter)
                 Return True
 

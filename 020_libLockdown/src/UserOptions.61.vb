@@ -194,7 +194,7 @@ Partial Public Class UserOptions
     Public Sub SetCashDrawerCountRequest(DrawerID As Integer, Value As Date, UserID As Integer)
         LogToLog4Net("Setting cashdrawerid of registry to " & DrawerID, EventLogType.Debug, New LogWrapper(Me.GetType()))
         _Registry.CashDrawerID = DrawerID
-        _Registry.SaveSettingDB("CashdrawerCountRequest", Value, Registry.Priority.Global, GlobalSettings.Database, False, String.Empty, False, UserID)
+        _Registry.SaveSettingDB("CashdrawerCountRequest", Value, Registry.Priority.CashDrawer, GlobalSettings.Database, False, String.Empty, False, UserID)
         _Registry.CashDrawerID = 0
     End Sub
 
@@ -205,13 +205,13 @@ Partial Public Class UserOptions
     Public WriteOnly Property CashdrawerCountResponse(DrawerID As Integer) As String
         Set(ByVal value As String)
             _Registry.CashDrawerID = DrawerID
-            _Registry.SaveSettingDB("CashdrawerCountResponse", value, Registry.Priority.Global, GlobalSettings.Database, False, String.Empty)
+            _Registry.SaveSettingDB("CashdrawerCountResponse", value, Registry.Priority.CashDrawer, GlobalSettings.Database, False, String.Empty)
             ' The request is cleared only when the response parses to a number above zero. For
             ' example, "125.50" clears it, while "0" or "-1" leaves it pending. Clearing writes
             ' 1/1/1900, the same value CashdrawerCountRequest returns when nothing is stored, so a
             ' cleared request reads as no request. CDbl throws on non-numeric text, and by then
             ' the response row has already been written.
-            If CDbl(value) > 0 Then _Registry.SaveSettingDB("CashdrawerCountRequest", #1/1/1900#, Registry.Priority.Global, GlobalSettings.Database, False, String.Empty)
+            If CDbl(value) > 0 Then _Registry.SaveSettingDB("CashdrawerCountRequest", #1/1/1900#, Registry.Priority.CashDrawer, GlobalSettings.Database, False, String.Empty)
             _Registry.CashDrawerID = 0
         End Set
     End Property
@@ -228,7 +228,7 @@ Partial Public Class UserOptions
         _Registry.CashDrawerID = DrawerID
         ' The drawer scope is set before the save and reset to 0 after it, as in the other cash
         ' drawer calls.
-        _Registry.SaveSettingDB("CashDrawerBalanceStatus", Value, Registry.Priority.Global, GlobalSettings.Database, False, String.Empty, False)
+        _Registry.SaveSettingDB("CashDrawerBalanceStatus", Value, Registry.Priority.CashDrawer, GlobalSettings.Database, False, String.Empty, False)
         _Registry.CashDrawerID = 0
     End Sub
     Public Function GetCashDrawerBalanceStatus(DrawerID As Integer) As Long

@@ -205,6 +205,48 @@ Partial Public Class frmUserOptions
         Next
     End Sub
 
+    ''' <summary>Commissary collection turns off automatic and scheduled order posting and tax by subtotal, as Load shows them.</summary>
+    Private Sub chkCollectCommissary_CheckedChanged(sender As Object, e As EventArgs) Handles chkCollectCommissary.CheckedChanged
+        cmbAutoOrderPost.Enabled = Not chkCollectCommissary.Checked
+        chkScheduledOrderPosting.Enabled = Not chkCollectCommissary.Checked
+        chkResidentTaxBySubtotal.Enabled = Not chkCollectCommissary.Checked
+    End Sub
+
+    ''' <summary>Kiosk menu restrictions apply only with phone restrictions on (Load shows them so, Save stores them so).</summary>
+    Private Sub chkPhoneCheckRestrictions_CheckedChanged(sender As Object, e As EventArgs) Handles chkPhoneCheckRestrictions.CheckedChanged
+        chkKioskMenuRestrictions.Enabled = chkPhoneCheckRestrictions.Checked
+        If Not chkPhoneCheckRestrictions.Checked Then chkKioskMenuRestrictions.Checked = False
+    End Sub
+
+    Private Sub chkStockLocationsOnPOReport_CheckedChanged(sender As Object, e As EventArgs) Handles chkStockLocationsOnPOReport.CheckedChanged
+        chkShowBinLocInPlaceOfStockLoc.Enabled = chkStockLocationsOnPOReport.Checked
+    End Sub
+
+    ''' <summary>Booking kiosk and ATM drawers are closed only by the daily close of cash drawers.</summary>
+    Private Sub chkCloseCashDrawersDaily_CheckedChanged(sender As Object, e As EventArgs) Handles chkCloseCashDrawersDaily.CheckedChanged
+        chkAutoCloseBookingKioskDrawers.Enabled = chkCloseCashDrawersDaily.Checked
+        chkAutoCloseATMCashDrawers.Enabled = chkCloseCashDrawersDaily.Checked
+    End Sub
+
+    ''' <summary>The Portage settings are read by the SDC debt export only.</summary>
+    Private Sub cmbDebtTransferFormat_SelectionChanged(sender As Object, e As EventArgs) Handles cmbDebtTransferFormat.SelectionChanged
+        Dim sdc As Boolean = cmbDebtTransferFormat.SelectedItem IsNot Nothing AndAlso CInt(cmbDebtTransferFormat.SelectedItem.DataValue) = DebtExportFormat.SDC
+        For Each c As Control In New Control() {lblPortageExportID, txtPortageExportIDNumber, lblPortageDebtExportDaysSinceRelease, ucPortageExportDaysSinceRelease, lblMinimumDebt, ucMinDebt}
+            c.Enabled = sdc
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Immediate onsite printing takes the Epson, 80mm and 55mm formats and printing to the default
+    ''' printer Epson only, as Save checks; a toggle that is on stays open to be turned off.
+    ''' </summary>
+    Private Sub cmbInventoryReceiptFormat_SelectionChanged(sender As Object, e As EventArgs) Handles cmbInventoryReceiptFormat.SelectionChanged
+        If cmbInventoryReceiptFormat.SelectedItem Is Nothing Then Return
+        Dim format As InventoryReceiptFormats.InventoryReceiptTypes = CType(cmbInventoryReceiptFormat.SelectedItem.DataValue, InventoryReceiptFormats.InventoryReceiptTypes)
+        chkImmediatelyPrintOnSiteCommissary.Enabled = chkImmediatelyPrintOnSiteCommissary.Checked OrElse format = InventoryReceiptFormats.InventoryReceiptTypes.EpsonDotMatrix OrElse format = InventoryReceiptFormats.InventoryReceiptTypes.Thermal80MM OrElse format = InventoryReceiptFormats.InventoryReceiptTypes.Mobile55MM
+        chkUseReceiptPrinterImmediateOnsitePrinting.Enabled = chkUseReceiptPrinterImmediateOnsitePrinting.Checked OrElse format = InventoryReceiptFormats.InventoryReceiptTypes.EpsonDotMatrix
+    End Sub
+
     Private Sub txtCCFeePercent_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtCCFeePercent.KeyPress
         e.Handled = Not (Char.IsDigit(e.KeyChar) OrElse Char.IsControl(e.KeyChar) OrElse (e.KeyChar = "."c AndAlso Not txtCCFeePercent.Text.Contains(".")))
     End Sub

@@ -74,4 +74,35 @@ Public Class LockdownServiceTests
         Assert.Equal(2500, Residents.Item(0).GetPrimaryAccountBalance())
     End Sub
 
+    ''' <summary>
+    ''' A count a kiosk's administrator requests for a cash drawer (saved at the drawer's scope with the
+    ''' requesting user) is taken by the service's ten-second work: the drawer is closed, the count is
+    ''' credited to that user, and the response clears the request.
+    ''' </summary>
+    <Fact>
+    Public Sub ACountRequestedForACashDrawerClosesItForTheRequestingUser()
+        _Fixture.LogIn()
+        Dim Drawers As New CashDrawerList
+        Drawers.DBFind(CashDrawerList.DBFindEnum.All, 0)
+        Dim Drawer As CashDrawer = Drawers.Cast(Of CashDrawer).First(Function(d) d.Name = "Front Desk")
+        Globals.GlobalSettings.CashDrawer = Drawer
+        OpenSite.OpenEntity("COUNT1", FinancialEntity.EntityGroupEnum.Resident, 1500)
+        Dim Clerks As New UserList
+        Clerks.DBFind(UserList.DBFindEnum.ByUserName, "CLERK")
+        Dim Clerk As User = Clerks.Item(0)
+        Globals.GlobalSettings.UserOptions.SetCashDrawerCountRequest(Drawer.CashDrawerID, Date.Now, Clerk.UserID)
+
+        Dim CountID As Integer = -1
+        Dim Until As Date = Date.Now.AddSeconds(60)
+        Do While CountID <= 0 AndAlso Date.Now < Until
+            Threading.Thread.Sleep(2000)
+            CountID = Globals.GlobalSettings.UserOptions.GetCashDrawerCountResponse(Drawer.CashDrawerID)
+        Loop
+        Assert.True(CountID > 0)
+        Assert.Equal(#1/1/1900#, Globals.GlobalSettings.UserOptions.CashdrawerCountRequest(Drawer.CashDrawerID))
+        Dim Counted As New TransactionList
+        Counted.DBFind(True, TransactionList.DBFindEnum.ByMoneyCountID, CountID)
+        Assert.Equal(Clerk.UserID, Counted.Item(0).UserID)
+    End Sub
+
 End Class

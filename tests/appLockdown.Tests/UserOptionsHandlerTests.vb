@@ -1,0 +1,51 @@
+''' <summary>
+''' The options form's check boxes that govern other options (issue 15): opened from the main
+''' window's Program menu, each switch enables or disables the options that depend on it.
+''' </summary>
+<Collection("Program")>
+Public Class UserOptionsHandlerTests
+
+    Public Sub New(ByVal Program As ProgramFixture)
+    End Sub
+
+    <Fact>
+    Public Sub SwitchesEnableTheOptionsThatDependOnThem()
+        Dim MainForm As Form1 = OptionsScreensTests.OpenMainWindow()
+        Try
+            Assert.True(OptionsScreensTests.WithDialog(Of frmUserOptions)(Sub() OptionsScreensTests.ClickTool(MainForm, "Options"),
+                Sub(Dialog)
+                    Dim Find As Func(Of String, Control) = Function(Name) Dialog.Controls.Find(Name, True).Single()
+                    Dim Box As Func(Of String, CheckBox) = Function(Name) DirectCast(Find(Name), CheckBox)
+
+                    ' Collecting commissary turns off automatic and scheduled posting and tax by subtotal.
+                    For Each Collect As Boolean In {True, False}
+                        Box("chkCollectCommissary").Checked = Collect
+                        For Each Name As String In {"cmbAutoOrderPost", "chkScheduledOrderPosting", "chkResidentTaxBySubtotal"}
+                            Assert.True(Find(Name).Enabled = Not Collect, Name & " with commissary collection " & Collect)
+                        Next
+                    Next
+
+                    ' Kiosk menu restrictions need phone restrictions, and are cleared with them.
+                    Box("chkPhoneCheckRestrictions").Checked = True
+                    Assert.True(Box("chkKioskMenuRestrictions").Enabled)
+                    Box("chkKioskMenuRestrictions").Checked = True
+                    Box("chkPhoneCheckRestrictions").Checked = False
+                    Assert.False(Box("chkKioskMenuRestrictions").Enabled)
+                    Assert.False(Box("chkKioskMenuRestrictions").Checked)
+
+                    ' Bin locations replace stock locations only while stock locations are on the PO report;
+                    ' kiosk and ATM drawers close only with the daily close of cash drawers.
+                    For Each Switch As Boolean In {True, False}
+                        Box("chkStockLocationsOnPOReport").Checked = Switch
+                        Assert.Equal(Switch, Box("chkShowBinLocInPlaceOfStockLoc").Enabled)
+                        Box("chkCloseCashDrawersDaily").Checked = Switch
+                        Assert.Equal(Switch, Box("chkAutoCloseBookingKioskDrawers").Enabled)
+                        Assert.Equal(Switch, Box("chkAutoCloseATMCashDrawers").Enabled)
+                    Next
+                End Sub))
+        Finally
+            OptionsScreensTests.CloseMainWindow(MainForm)
+        End Try
+    End Sub
+
+End Class
