@@ -40,7 +40,7 @@ Partial Public Class FinancialEntityList
             Case DBFindEnum.EntityGroup
                 myDB.AddSelectParameter("EntityGroup", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 If Value1 = FinancialEntity.EntityGroupEnum.SiteFund Then
-                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 End If
                 If CType(Value1, Integer) = FinancialEntity.EntityGroupEnum.Resident Then
                     myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
@@ -53,13 +53,14 @@ Partial Public Class FinancialEntityList
 
             Case DBFindEnum.SiteFunds
                 myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.SiteFund, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsBondFund", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.BondFunds
+                ' Bond agencies are site funds that are not debit agencies (ordinary funds are None).
                 myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.SiteFund, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsBondFund", "1", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
@@ -325,20 +326,20 @@ Partial Public Class FinancialEntityList
 
             Case DBFindEnum.WithOrderPreorders
                 myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT OrderEntityID FROM PreOrders WHERE IsPosted = 0 ) ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.WithUnpostedHandheldOrders
                 myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT EntityID FROM HandheldTransactions WHERE IsPosted = 0 ) ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.WithPendingCredits
                 myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT OrderEntityID FROM InvoiceDetails WHERE QtyPendingCredit > 0) ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.WithPendingCreditForSaleEntities
@@ -357,14 +358,14 @@ Partial Public Class FinancialEntityList
                 If strList.Length = 1 Then Throw New Exception("No sale entity specified for credits for sale entities query")
                 strList &= ")"
                 myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT OrderEntityID FROM InvoiceDetails WHERE QtyPendingCredit > 0 AND SaleEntityID IN " & strList & ")", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.WithPendingCreditsNoVend
                 myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT OrderEntityID FROM InvoiceDetails WHERE QtyPendingCredit > 0 AND IsVendOrder = 0) ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.WithPendingCreditForSaleEntitiesNoVend
@@ -383,32 +384,32 @@ Partial Public Class FinancialEntityList
                 If strList.Length = 1 Then Throw New Exception("No sale entity specified for credits for sale entities query")
                 strList &= ")"
                 myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT OrderEntityID FROM InvoiceDetails WHERE QtyPendingCredit > 0 AND IsVendOrder = 0 AND SaleEntityID IN " & strList & ")", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.WithOrdersOnInvoice
                 myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT OrderEntityID FROM InvoiceDetails WHERE InvoiceID = " & CLng(Value1) & ") ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.WithOrdersOnInvoiceList
                 myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT OrderEntityID FROM InvoiceDetails WHERE InvoiceID IN " & BuildNumericIDList(Value1) & ") ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.WithOrdersOfProductID
                 myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT OrderEntityID FROM InvoiceDetails WHERE ProductID = " & CLng(Value1) & ") ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.WithRestrictionIDManAssigned
                 myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT EntityID FROM RestrictionAssignments WHERE RestrictionID = " & CLng(Value1) & " AND RemovedOn = '" & Date.MaxValue.ToString & "')", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.ActiveGroup
@@ -417,7 +418,8 @@ Partial Public Class FinancialEntityList
                 If CType(Value1, Integer) = FinancialEntity.EntityGroupEnum.Resident Then
                     myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 ElseIf Value1 = FinancialEntity.EntityGroupEnum.SiteFund Then
-                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                    ' The active site funds that are not debit agencies.
+                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 End If
                 myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
@@ -428,7 +430,7 @@ Partial Public Class FinancialEntityList
                 If CType(Value1, Integer) = FinancialEntity.EntityGroupEnum.Resident Then
                     myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 ElseIf Value1 = FinancialEntity.EntityGroupEnum.SiteFund Then
-                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 End If
                 myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
@@ -440,9 +442,9 @@ Partial Public Class FinancialEntityList
                 If CType(Value1, Integer) = FinancialEntity.EntityGroupEnum.Resident Then
                     myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 ElseIf Value1 = FinancialEntity.EntityGroupEnum.SiteFund Then
-                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 End If
-                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.WithTransactionsSinceDate
@@ -479,13 +481,13 @@ Partial Public Class FinancialEntityList
                 myDB.AddSelectParameter("FundGroupID", Value2, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None, False, 1)
                 myDB.AddSelectParameter("FundGroupID", Nothing, SearchParameter.ParamTestEnum.Null, SearchParameter.OrderCriteriaEnum.None, False, 1)
                 myDB.AddSelectParameter("IsBondFund", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("EntityID", GlobalSettings.UserOptions.GiftCardEntityID, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("EntityID", GlobalSettings.UserOptions.OverShortEntityID, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("EntityID", GlobalSettings.UserOptions.EmailFundID, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("EntityID", GlobalSettings.UserOptions.TimedProductFundID, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 'the funds to sweep list should NOT include giftcards,emails.
-                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.FundsToSweep_InFundGroup
@@ -495,19 +497,19 @@ Partial Public Class FinancialEntityList
                 'the funds to sweep list should NOT include giftcards,emails.
                 myDB.AddSelectParameter("FundGroupID", Value1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsBondFund", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("EntityID", GlobalSettings.UserOptions.GiftCardEntityID, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("EntityID", GlobalSettings.UserOptions.OverShortEntityID, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("EntityID", GlobalSettings.UserOptions.EmailFundID, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("EntityID", GlobalSettings.UserOptions.TimedProductFundID, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
 
-                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.WithOrderPreordersForCustomer
                 myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT OrderEntityID FROM PreOrders WHERE IsPosted = 0 AND CustomerSiteID = " & CLng(Value1) & " ) ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.ResidentsActiveWithBalanceBelow
@@ -516,8 +518,8 @@ Partial Public Class FinancialEntityList
                 myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT EntityID FROM Accounts WHERE Balance <= " & CDec(Value1) _
                  & " AND AccountNumber = " & CInt(AccountList.AccountType.LIAB_RESIDENT_BALANCES) & " AND SubAccountKey = " & CInt(ResidentBalanceType.ResidentBalanceTypeEnum.Main) _
                  & " ) ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
             Case DBFindEnum.ResidentsWithBalanceBelow
                 myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT EntityID FROM Accounts WHERE Balance <= " & CDec(Value1) _
@@ -532,16 +534,16 @@ Partial Public Class FinancialEntityList
             Case DBFindEnum.ResidentsPendingReleaseAfterBonding
                 myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT Transactions.PrimaryEntityID FROM Transactions, TransactionDetails, Entities WHERE Transactions.PrimaryEntityID = Entities.EntityID AND Transactions.DateWritten >= Entities.DateOpened AND Transactions.IsCleared = 1 AND Transactions.TransactionType = " & Transaction.TransactionType.Bond & " and TransactionDetails.TransactionID = Transactions.TransactionID and TransactionDetails.IgnoreBondRelease=0) ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
                 'finds residents who still have non-bonding fees though all their cleared bonding-in has been cancelled.
             Case DBFindEnum.ResidentsPendingReleaseAfterNonCancelledBonding
                 myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT Transactions.PrimaryEntityID FROM Transactions, TransactionDetails, Entities WHERE Transactions.PrimaryEntityID = Entities.EntityID AND Transactions.DateWritten >= Entities.DateOpened AND Transactions.IsCleared = 1 AND Transactions.TransactionType = " & Transaction.TransactionType.Bond & " and TransactionDetails.TransactionID = Transactions.TransactionID and TransactionDetails.IgnoreBondRelease=0 and TransactionDetails.BondStatus <> 4) ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.MergeEntityID
@@ -566,47 +568,47 @@ Partial Public Class FinancialEntityList
                 End If
                 Select Case CInt(Value2)
                     Case modMisc.ElectronicMonitoringSortOrder.ID
-                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("UserName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("UserName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                     Case modMisc.ElectronicMonitoringSortOrder.Name
-                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("UserName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("UserName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                     Case modMisc.ElectronicMonitoringSortOrder.Jurisdiction
-                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("UserName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("UserName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                     Case modMisc.ElectronicMonitoringSortOrder.District
-                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("UserName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("UserName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                     Case modMisc.ElectronicMonitoringSortOrder.Type
-                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("UserName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("UserName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                     Case modMisc.ElectronicMonitoringSortOrder.Officer
-                        myDB.AddSelectParameter("UserName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("UserName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                     Case Else
                         Throw New Exception("Unknown sort order")
                 End Select
@@ -621,41 +623,41 @@ Partial Public Class FinancialEntityList
                 End If
                 Select Case CInt(Value2)
                     Case modMisc.ElectronicMonitoringSortOrder.ID
-                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                     Case modMisc.ElectronicMonitoringSortOrder.Name
-                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                     Case modMisc.ElectronicMonitoringSortOrder.Jurisdiction
-                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                     Case modMisc.ElectronicMonitoringSortOrder.District
-                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                     Case modMisc.ElectronicMonitoringSortOrder.Type
-                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                     Case modMisc.ElectronicMonitoringSortOrder.Officer
-                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("SSNString", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("Jurisdiction", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("District", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                        myDB.AddSelectParameter("EMType", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                     Case Else
                         Throw New Exception("Unknown sort order")
                 End Select
@@ -674,9 +676,9 @@ Partial Public Class FinancialEntityList
                 If CType(Value1, Integer) = FinancialEntity.EntityGroupEnum.Resident Then
                     myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 ElseIf Value1 = FinancialEntity.EntityGroupEnum.SiteFund Then
-                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 End If
-                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
             Case DBFindEnum.InactiveGroupCloseBetweenDates
@@ -687,9 +689,9 @@ Partial Public Class FinancialEntityList
                 If CType(Value1, Integer) = FinancialEntity.EntityGroupEnum.Resident Then
                     myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 ElseIf Value1 = FinancialEntity.EntityGroupEnum.SiteFund Then
-                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 End If
-                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
 
                 'get all residents with an active bill amount (the difference of the debt collection (4000) transactions and the trips and partial bonding coming in since 6 months ago) of more than a certain amount
@@ -701,9 +703,9 @@ Partial Public Class FinancialEntityList
                 If CType(Value1, Integer) = FinancialEntity.EntityGroupEnum.Resident Then
                     myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 ElseIf Value1 = FinancialEntity.EntityGroupEnum.SiteFund Then
-                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 End If
-                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("Name", "0", SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                 myDB.AddSelectParameter("SSNString", "''", SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter(" (SELECT SUM(WriteAmount - ClrAmount) FROM Transactions where TransactionType = 4000 and isVoided=0 and isCleared=0 and PrimaryEntityID = Entities.EntityID AND SecEntityID <> " & GlobalSettings.UserOptions.DebtCollectionFundID & ") > 0", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 'debt is only collectable if it is not held by the debt collection fund.
@@ -731,8 +733,8 @@ Partial Public Class FinancialEntityList
                 myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident.ToString("D"), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter(" EntityID IN (SELECT DISTINCT EntityID FROM Accounts WHERE Balance > 0 AND Balance < " & CDec(Value1) / 100 & " AND AccountNumber = " & CInt(AccountList.AccountType.LIAB_RESIDENT_BALANCES) & " AND SubAccountKey = " & CInt(ResidentBalanceType.ResidentBalanceTypeEnum.Main) & " AND BankAccountID = " & CLng(Value4) & " ) ", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
-                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("FirstName", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
 
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
@@ -770,7 +772,7 @@ Partial Public Class FinancialEntityList
                 myDB.AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 If Value2 = FinancialEntity.EntityGroupEnum.SiteFund Then
-                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                    myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 End If
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
@@ -982,7 +984,7 @@ Partial Public Class FinancialEntityList
                 myDB.AddSelectParameter("IsActive", True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 'this should also precisely restrict to onsite, but now is given by all funds that hold residents' commissary. This excludes the entity that holds OUR profit.
                 myDB.AddSelectParameter("IsOnsiteCommissaryFund", True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
+                myDB.AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
             Case DBFindEnum.ResidentReleaseDateAfter

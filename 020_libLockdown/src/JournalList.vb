@@ -164,7 +164,7 @@ Public Class JournalList
         Select Case Type
             Case DBFindEnum.ByAccountID
                 DB.AddSelectParameter("AccountID", Value)
-                DB.AddSelectParameter("DatePosted", "0", SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.Descending)
+                DB.AddSelectParameter("DatePosted", "0", SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Descending)
                 DB.DBSelectQuery(ClearRecords, _ds, da)
             Case DBFindEnum.ByEntityID
                 ' This is raw SQL text. SafeID lets only a whole number through, and anything

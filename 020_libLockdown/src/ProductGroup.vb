@@ -220,8 +220,9 @@ Public Class ProductGroupList
 
             Case DBFindEnum.All
                 ' All is the only search, Value is not used, and the function always returns
-                ' Nothing.
-                db.DBSelectQuery(True, _ds, table, "PrintPriority", "0", SearchParameter.ParamTestEnum.Equal)
+                ' Nothing. PrintPriority is named with no test, so every group loads (new groups
+                ' start at priority 1).
+                db.DBSelectQuery(True, _ds, table, "PrintPriority", "0", SearchParameter.ParamTestEnum.NoTest)
 
         End Select
 

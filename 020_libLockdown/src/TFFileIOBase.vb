@@ -688,9 +688,11 @@ Public MustInherit Class TFFileIOBase
       Next
     Catch e As Exception
       Throw e
+    Finally
+      ' Closed on a failed line too, so the file is not held open for the next try.
+      ExportStreamWriter.Close()
     End Try
 
-    ExportStreamWriter.Close()
     Return _Warnings
   End Function
 

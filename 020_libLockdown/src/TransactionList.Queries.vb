@@ -34,7 +34,7 @@ Partial Public Class TransactionList
             Case DBFindEnum.BondPaymentsForBondIDNoVoids : ItemType = Transaction.TransactionType.Bill : BillType = Transaction.BillTypeEnum.Bond : LiveOnly = True
             Case DBFindEnum.BondFeesForBondID : ItemType = Transaction.TransactionType.Bill : BillType = Transaction.BillTypeEnum.BondFee
             Case DBFindEnum.SecondBondFeesForBondID : ItemType = Transaction.TransactionType.Bill : BillType = Transaction.BillTypeEnum.SecondBondFee
-            Case DBFindEnum.BondsmanPaysForBondID : ItemType = Transaction.TransactionType.BondsmanBondPay
+            Case DBFindEnum.BondsmanPaysForBondID, DBFindEnum.bycTransID : ItemType = Transaction.TransactionType.BondsmanBondPay
             Case DBFindEnum.BondCancelForBondID : ItemType = Transaction.TransactionType.BondCancel
             Case DBFindEnum.POReceiptsForPOID : ItemType = Transaction.TransactionType.POReceipt
             Case DBFindEnum.POCancelsForPOID : ItemType = Transaction.TransactionType.PurchaseOrderCancel
@@ -88,7 +88,7 @@ Partial Public Class TransactionList
                 db.DBSelectQuery(ClearRecords, _ds, Adapter)
                 Return True
 
-            Case DBFindEnum.BondsSweptByCheckID, DBFindEnum.AccountForfeitureByCheckID, DBFindEnum.AllTransactionsByRemittedID
+            Case DBFindEnum.BondsSweptByCheckID, DBFindEnum.AccountForfeitureByCheckID, DBFindEnum.AllTransactionsByRemittedID, DBFindEnum.TransBankDisburseAll
                 ' The check is linked from the details of what it paid out.
                 db.AddJoinParameter("Transactions.TransactionID", "TransactionDetails.TransactionID")
                 If Type = DBFindEnum.AllTransactionsByRemittedID Then
@@ -102,12 +102,17 @@ Partial Public Class TransactionList
 
             Case DBFindEnum.TransactionByGUIDReference : ByField = "GUIDReference"
             Case DBFindEnum.InvoiceTransByInvoiceID : ByField = "InvoiceID"
-            Case DBFindEnum.CashDrawerTransactionsByDrawer
+            Case DBFindEnum.CashDrawerTransactionsByDrawer, DBFindEnum.AllCashDrawerTransactions
                 ' The drawer's cash not yet taken into a count (MoneyCountID 0), of the types a
-                ' drawer count totals.
+                ' drawer count totals; for AllCashDrawerTransactions, those of every drawer over the
+                ' period the longer overloads stage.
                 db.AddSelectParameter("TransactionType", "(" & CInt(Transaction.TransactionType.Add) & "," & CInt(Transaction.TransactionType.AddReissue) & "," & CInt(Transaction.TransactionType.AddVoid) & "," & CInt(Transaction.TransactionType.CashDisbursement) & "," & CInt(Transaction.TransactionType.CashDisbursementReissue) & "," & CInt(Transaction.TransactionType.CashDisbursementVoid) & ")", ParamTestEnum.InList)
-                db.AddSelectParameter("CashDrawerID", Value)
-                db.AddSelectParameter("MoneyCountID", 0)
+                If Type = DBFindEnum.AllCashDrawerTransactions Then
+                    db.AddSelectParameter("CashDrawerID", 0, ParamTestEnum.GreaterThan)
+                Else
+                    db.AddSelectParameter("CashDrawerID", Value)
+                    db.AddSelectParameter("MoneyCountID", 0)
+                End If
                 db.DBSelectQuery(ClearRecords, _ds, Adapter)
                 Return True
 
@@ -155,6 +160,16 @@ Partial Public Class TransactionList
                 db.DBSelectQuery(ClearRecords, _ds, Adapter)
                 Return True
 
+            Case DBFindEnum.UncountedImportsByDrawer
+                ' The balances a resident import put in the drawer (receipts of add type Import),
+                ' not yet taken into a drawer count; the imports close the drawer with them.
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Add)
+                db.AddSelectParameter("AddType", Transaction.AddTypeEnum.Import)
+                db.AddSelectParameter("CashDrawerID", Value)
+                db.AddSelectParameter("MoneyCountID", 0)
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
+
             Case DBFindEnum.UnclearedChecksNoVoids, DBFindEnum.dbfUnclearedLongIDAndTransactionType, DBFindEnum.UnclearedBillsByEntityID, DBFindEnum.ActiveBillsByEntity, DBFindEnum.UnreleasedHoldsByEntityID, DBFindEnum.BondsActiveByEntityID
                 ' Open items: neither cleared nor voided. The check searches take the dates the
                 ' longer DBFind overloads stage; the others are one entity's open items.
@@ -189,26 +204,97 @@ Partial Public Class TransactionList
                 db.DBSelectQuery(ClearRecords, _ds, Adapter)
                 Return True
 
-            Case DBFindEnum.AllChecks, DBFindEnum.MoneyCounts, DBFindEnum.CustomerInvoicesAllPosted, DBFindEnum.AllTransactions, DBFindEnum.TransactionsByTypeEntityDate, DBFindEnum.ByBondPaymentDate,
-                 DBFindEnum.AllCashDisbursements, DBFindEnum.AllDeposits
+            Case DBFindEnum.AllChecks, DBFindEnum.MoneyCounts, DBFindEnum.CustomerInvoicesAllPosted, DBFindEnum.AllTransactions, DBFindEnum.TransactionsByTypeEntityDate, DBFindEnum.ByBondPaymentDate, DBFindEnum.FindByBothDatesAndSecEntityID,
+                 DBFindEnum.AllCashDisbursements, DBFindEnum.AllDeposits, DBFindEnum.AllMoneyReceipts, DBFindEnum.BillPaymentsALL, DBFindEnum.InvoiceNumber_or_DateRange_or_MinAge,
+                 DBFindEnum.AddsAll, DBFindEnum.AllDepositsAndACHDeposits, DBFindEnum.AllChecksAndDeposits, DBFindEnum.AllACHs, DBFindEnum.VoidedChecks,
+                 DBFindEnum.BillWriteOffsActive, DBFindEnum.BillWriteOffsActiveByFundID, DBFindEnum.InvoiceTransactionsAll, DBFindEnum.AllTransactionsNoSkippedIDs, DBFindEnum.FundChecks
                 ' Searches over a period: the date bounds (and user, if any) are staged by the
                 ' DBFind overload the caller used, and Value is 0 or a transaction type.
+                ' (InvoiceNumber_or_DateRange_or_MinAge, as the general ledger passes it with 0: the
+                ' period's transactions.)
                 Select Case Type
                     Case DBFindEnum.AllChecks : db.AddSelectParameter("TransactionType", Transaction.TransactionType.Check)
                     Case DBFindEnum.AllCashDisbursements : db.AddSelectParameter("TransactionType", Transaction.TransactionType.CashDisbursement)
+                    Case DBFindEnum.AllMoneyReceipts, DBFindEnum.AddsAll : db.AddSelectParameter("TransactionType", Transaction.TransactionType.Add)
+                    Case DBFindEnum.AllACHs : db.AddSelectParameter("TransactionType", Transaction.TransactionType.ACH)
+                    Case DBFindEnum.AllDepositsAndACHDeposits : db.AddSelectParameter("TransactionType", "(" & CInt(Transaction.TransactionType.Deposit) & "," & CInt(Transaction.TransactionType.ACHDeposit) & ")", ParamTestEnum.InList)
+                    Case DBFindEnum.AllChecksAndDeposits : db.AddSelectParameter("TransactionType", "(" & CInt(Transaction.TransactionType.Check) & "," & CInt(Transaction.TransactionType.Deposit) & ")", ParamTestEnum.InList)
+                    Case DBFindEnum.VoidedChecks
+                        ' The checks voided (VoidedChecksByVoidDate stages their DateVoided bounds).
+                        db.AddSelectParameter("TransactionType", Transaction.TransactionType.Check)
+                        db.AddSelectParameter("IsVoided", 1)
+                    Case DBFindEnum.BillWriteOffsActive, DBFindEnum.BillWriteOffsActiveByFundID
+                        ' The live debt write-offs, of every fund or of the fund Value.
+                        db.AddSelectParameter("TransactionType", Transaction.TransactionType.ResidentDebtWriteoff)
+                        db.AddSelectParameter("IsVoided", 0)
+                        If Type = DBFindEnum.BillWriteOffsActiveByFundID Then db.AddSelectParameter("SecEntityID", Value)
+                    Case DBFindEnum.InvoiceTransactionsAll : db.AddSelectParameter("InvoiceID", 0, ParamTestEnum.GreaterThan)
+                    Case DBFindEnum.FundChecks
+                        ' The checks written from a site fund (the fund is the check's primary entity).
+                        db.AddSelectParameter("TransactionType", Transaction.TransactionType.Check)
+                        db.AddSelectParameter(" PrimaryEntityID IN (SELECT EntityID FROM Entities WHERE EntityGroup = " & CInt(FinancialEntity.EntityGroupEnum.SiteFund) & ")", 0, ParamTestEnum.Passthrough)
+                    Case DBFindEnum.BillPaymentsALL : db.AddSelectParameter("TransactionType", Transaction.TransactionType.BillPayment)
                     Case DBFindEnum.AllDeposits : db.AddSelectParameter("TransactionType", Transaction.TransactionType.Deposit)
                     Case DBFindEnum.MoneyCounts : db.AddSelectParameter("TransactionType", Transaction.TransactionType.MoneyCount)
                     Case DBFindEnum.CustomerInvoicesAllPosted
                         db.AddSelectParameter("TransactionType", Transaction.TransactionType.CustomerInvoice)
                         db.AddSelectParameter("IsPosted", 1)
-                    Case DBFindEnum.ByBondPaymentDate
+                    Case DBFindEnum.ByBondPaymentDate, DBFindEnum.FindByBothDatesAndSecEntityID
                         db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bill)
                         db.AddSelectParameter("AddType", Transaction.BillTypeEnum.Bond)
                         db.AddSelectParameter("IsVoided", 0)
+                        ' The bond payments made to the agency Value (0 for every agency).
+                        If Type = DBFindEnum.FindByBothDatesAndSecEntityID AndAlso CLng(Value) <> 0 Then db.AddSelectParameter("SecEntityID", Value)
                     Case DBFindEnum.TransactionsByTypeEntityDate
                         ' A type of 0 selects every type.
                         If Value IsNot Nothing AndAlso CLng(Value) <> 0 Then db.AddSelectParameter("TransactionType", Value)
                 End Select
+                db.AddSelectParameter("TransactionID", 0, ParamTestEnum.GreaterThan)
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
+
+            Case DBFindEnum.FundSweeps, DBFindEnum.AchDebitsAndDepositsByFundID, DBFindEnum.ActiveUnpaidBillsByPayToEntity, DBFindEnum.WithdrawlsToDrawer, DBFindEnum.TagRemittanceChecks
+                ' A fund's (Value) transactions over the period the longer overloads stage: its sweeps
+                ' and ACH debits and deposits (the fund on either side), the live unpaid bills it is
+                ' owed, the cash paid out of it into a drawer and the checks written from it.
+                Select Case Type
+                    Case DBFindEnum.FundSweeps, DBFindEnum.AchDebitsAndDepositsByFundID
+                        If Type = DBFindEnum.FundSweeps Then
+                            db.AddSelectParameter("TransactionType", Transaction.TransactionType.FundSweep)
+                        Else
+                            db.AddSelectParameter("TransactionType", "(" & CInt(Transaction.TransactionType.ACH) & "," & CInt(Transaction.TransactionType.ACHDeposit) & ")", ParamTestEnum.InList)
+                        End If
+                        db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                        db.AddSelectParameter("PrimaryEntityID", Value, ParamTestEnum.Equal, OrderCriteriaEnum.None, False, 1)
+                        db.AddSelectParameter("SecEntityID", Value, ParamTestEnum.Equal, OrderCriteriaEnum.None, False, 1)
+                    Case DBFindEnum.ActiveUnpaidBillsByPayToEntity
+                        db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bill)
+                        db.AddSelectParameter("SecEntityID", Value)
+                        db.AddSelectParameter("IsCleared", 0)
+                        db.AddSelectParameter("IsVoided", 0)
+                    Case DBFindEnum.WithdrawlsToDrawer
+                        db.AddSelectParameter("TransactionType", Transaction.TransactionType.CashDisbursement)
+                        db.AddSelectParameter("PrimaryEntityID", Value)
+                    Case DBFindEnum.TagRemittanceChecks
+                        db.AddSelectParameter("TransactionType", Transaction.TransactionType.Check)
+                        db.AddSelectParameter("PrimaryEntityID", Value)
+                End Select
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
+
+            Case DBFindEnum.AllTRIPDebtTransfers
+                ' The resident debts transferred to TRIP (their details carry a debt number) over
+                ' the period the longer overloads stage.
+                db.AddJoinParameter("Transactions.TransactionID", "TransactionDetails.TransactionID")
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.ResidentDebtTransfer)
+                db.AddSelectParameter("TransactionDetails.DebtNumber", "", ParamTestEnum.NotEqual)
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
+
+            Case DBFindEnum.AllTransactionsByUser
+                ' Every transaction of the staged period written by the user Value (0: any user);
+                ' the Fix Mistakes list passes the user here, the user reports stage it.
+                If Value IsNot Nothing AndAlso CLng(Value) > 0 Then db.AddSelectParameter("UserID", Value)
                 db.AddSelectParameter("TransactionID", 0, ParamTestEnum.GreaterThan)
                 db.DBSelectQuery(ClearRecords, _ds, Adapter)
                 Return True
@@ -308,6 +394,72 @@ Partial Public Class TransactionList
                 db.AddSelectParameter("IsCleared", 1)
                 db.AddSelectParameter("IsVoided", 0)
                 db.AddSelectParameter("TransactionDetails.DisburseTransactionID", 0)
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
+
+            Case DBFindEnum.BondsActiveAll, DBFindEnum.BondsPaidUnsweptByAgencyID
+                ' Live bonds not yet swept (no disbursing check in their detail); the by-agency
+                ' search takes only the paid (cleared) bonds of the agency Value.
+                db.AddJoinParameter("Transactions.TransactionID", "TransactionDetails.TransactionID")
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bond)
+                db.AddSelectParameter("IsVoided", 0)
+                db.AddSelectParameter("TransactionDetails.DisburseTransactionID", 0)
+                If Type = DBFindEnum.BondsPaidUnsweptByAgencyID Then
+                    db.AddSelectParameter("IsCleared", 1)
+                    db.AddSelectParameter("SecEntityID", Value)
+                End If
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
+
+            Case DBFindEnum.BondsPaid, DBFindEnum.BondsUnpaid, DBFindEnum.AllBondsNoVoids, DBFindEnum.BondsPaidByAgencyID
+                ' Live bonds over the period the longer overloads stage: paid (cleared), unpaid, all,
+                ' or the paid bonds of the agency Value.
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bond)
+                db.AddSelectParameter("IsVoided", 0)
+                If Type = DBFindEnum.BondsPaid OrElse Type = DBFindEnum.BondsPaidByAgencyID Then db.AddSelectParameter("IsCleared", 1)
+                If Type = DBFindEnum.BondsUnpaid Then db.AddSelectParameter("IsCleared", 0)
+                If Type = DBFindEnum.BondsPaidByAgencyID Then db.AddSelectParameter("SecEntityID", Value)
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
+
+            Case DBFindEnum.AllAgenciesAllCollections
+                ' The bills and bill payments the fund Value stands on either side of.
+                db.AddSelectParameter("TransactionType", "(" & CInt(Transaction.TransactionType.Bill) & "," & CInt(Transaction.TransactionType.BillPayment) & ")", ParamTestEnum.InList)
+                db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                db.AddSelectParameter("PrimaryEntityID", Value, ParamTestEnum.Equal, OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("SecEntityID", Value, ParamTestEnum.Equal, OrderCriteriaEnum.None, False, 1)
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
+
+            Case DBFindEnum.DisbursementsByFund, DBFindEnum.DisbursementsByFundPostDate, DBFindEnum.ReceivedByFund
+                ' The checks written from the fund Value; what a bond agency received are the checks
+                ' of its bond sweeps (those named as disbursing check in a bond's detail).
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Check)
+                db.AddSelectParameter("PrimaryEntityID", Value)
+                If Type = DBFindEnum.ReceivedByFund Then db.AddSelectParameter(" TransactionID IN (SELECT TransactionDetails.DisburseTransactionID FROM Transactions Bonds, TransactionDetails WHERE Bonds.TransactionID = TransactionDetails.TransactionID AND Bonds.TransactionType = " & CInt(Transaction.TransactionType.Bond) & ")", 0, ParamTestEnum.Passthrough)
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
+
+            Case DBFindEnum.FindBondAddsByParentTransactionID
+                ' The receipts that paid the bond Value: the parents of its live bond payments.
+                Dim Payments As New TransactionList
+                Payments.DBFind(True, DBFindEnum.BondPaymentsForBondIDNoVoids, Value)
+                db.AddSelectParameter("TransactionID", "(0" & String.Concat(Payments.Cast(Of Transaction).Select(Function(t) "," & t.ParentTransactionID)) & ")", ParamTestEnum.InList)
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
+
+            Case DBFindEnum.LedgerAndChecknum
+                ' The bonds swept by the checks of number Value; 0 gives the bonds not swept yet.
+                Dim Checks As New TransactionList
+                If CLng(Value) <> 0 Then Checks.DBFind(True, DBFindEnum.CheckByNumber, Value)
+                db.AddJoinParameter("Transactions.TransactionID", "TransactionDetails.TransactionID")
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bond)
+                db.AddSelectParameter("IsVoided", 0)
+                If CLng(Value) = 0 Then
+                    db.AddSelectParameter("TransactionDetails.DisburseTransactionID", 0)
+                Else
+                    db.AddSelectParameter("TransactionDetails.DisburseTransactionID", "(0" & String.Concat(Checks.Cast(Of Transaction).Select(Function(t) "," & t.TransactionID)) & ")", ParamTestEnum.InList)
+                End If
                 db.DBSelectQuery(ClearRecords, _ds, Adapter)
                 Return True
 

@@ -212,6 +212,8 @@ Partial Public Class frmINVCustomerEdit
         _Detail.EntityID = entity.EntityID
         If _Detail.IsNew Then _Detail.DBNew(Nothing) Else _Detail.DBUpdate(Nothing)
         UcContactList1.SaveContacts(entity.EntityID)
+        ' The shared list of customer sites is reloaded so other screens see the change.
+        libLockdown.Globals.GlobalSettings.LoadCustomerSites()
 
         Me.DialogResult = DialogResult.OK
         Me.Close()

@@ -62,6 +62,8 @@ Public Class frmINVInventoryEdit
         Else
             entity.DBUpdate(Nothing)
         End If
+        ' The shared list of locations is reloaded so other screens see the change.
+        libLockdown.Globals.GlobalSettings.LoadInventoryLocations()
         Me.DialogResult = DialogResult.OK
         Me.Close()
     End Sub

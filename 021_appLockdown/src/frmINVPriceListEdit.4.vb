@@ -15,6 +15,8 @@ Partial Public Class frmINVPriceListEdit
     Private Sub frmINVPriceListEdit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         If PriceList Is Nothing Then Throw New ArgumentException("PriceList is Nothing.")
         PricelistChanges = New Dictionary(Of Long, List(Of PricelistChange.Properties))
+        _DisplayMassList = New Hashtable
+        _DisplayVolumeList = New Hashtable
 
         cmbMarkupMethod.Items.Clear()
         For Each method As PriceList.MarkupMethodEnum In [Enum].GetValues(GetType(PriceList.MarkupMethodEnum))
@@ -211,6 +213,8 @@ Partial Public Class frmINVPriceListEdit
             If price.PriceListID <> PriceList.PriceListID Then price.PriceListID = PriceList.PriceListID
         Next
         ProductPrices.DBUpdate()
+        ' The customer sites' cached prices are reloaded, as a save to several price lists does.
+        GlobalSettings.LoadCustomerSites()
         Me.DialogResult = DialogResult.OK
         Me.Close()
     End Sub

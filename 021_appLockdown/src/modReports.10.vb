@@ -419,7 +419,7 @@ Partial Module modReports
         Dim Users As New UserList
         Users.DBFind(UserList.DBFindEnum.AllUsers, 0)
         Dim Accounts As New AccountList
-        Accounts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.LIAB_RESIDENT_BALANCES)
+        Accounts.DBFind(True, AccountList.DBFindEnum.AllByNumber, AccountList.AccountType.LIAB_RESIDENT_BALANCES)
         Dim Report As New rptEMSResidentList With {.Users = Users, .Accounts = Accounts, .EMTransactions = MonitoringFees(Residents, False, StartDate, EndDate), .SupervisionTransactions = MonitoringFees(Residents, True, StartDate, EndDate)}
         Report.Residents = Residents
         ShowTitled(Destination, Report, "Electronic Monitoring and Supervision Residents", TransactionSubtitle(StartDate, EndDate) & vbCrLf & "Sorted By " & SortText)
@@ -1154,7 +1154,7 @@ Partial Module modReports
             Dim Category As String = If(Payees.ContainsKey(Bill.SecEntityID), Payees(Bill.SecEntityID).DisplayName, "")
             Dim Row As New rptDetailedDebt.ReportModel With {.ResidentID = Resident.ResidentIDString, .ResidentName = Resident.DisplayName, .Category = Category, .ContractDate = Bill.DatePosted.ToShortDateString,
                 .Payment = Payment.WriteAmount, .DebtAmount = Bill.WriteAmount, .CurrentAmountPaid = Bill.ClrAmount, .OriginalTransactionID = CStr(Bill.TransactionID),
-                .TransactionDate = Payment.DatePosted.ToShortDateString, .TransactionID = CStr(Payment.TransactionID), .TransactionType = "Payment"}
+                .TransactionDate = Payment.DatePosted.ToShortDateString, .TransactionID = CStr(Payment.TransactionID), .TransactionType = CStr(CInt(Payment.Type))}
             If Not Report.ResidentPayments.ContainsKey(Row.OriginalTransactionID) Then
                 Report.ResidentPayments(Row.OriginalTransactionID) = New ArrayList
                 Rows.Add(Row)

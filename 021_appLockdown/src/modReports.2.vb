@@ -366,7 +366,7 @@ Partial Module modReports
         End If
         Dim bank As BankAccount = GlobalSettings.BankAccountsAll.Find(BankAccountList.FindEnum.ByID, BankAccountID)
         Dim bankName As String = GetReportBankAccountSubtitle(BankAccountID)
-        accounts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.LIAB_RESIDENT_BALANCES)
+        accounts.DBFind(True, AccountList.DBFindEnum.AllByNumber, AccountList.AccountType.LIAB_RESIDENT_BALANCES)
 
         Dim f As New rptResidentBalances
         ' Residents are sorted by SSNPrefix, then SSN.
@@ -402,7 +402,7 @@ Partial Module modReports
             ht.Add(reader("EntityID"), reader("TransactionType"))
         End While
         reader.Close()
-        accounts.DBFind(True, AccountList.DBFindEnum.AllByType, "2000")
+        accounts.DBFind(True, AccountList.DBFindEnum.AllByNumber, "2000")
 
         Dim f As New rptResidentBalancesDOC
         entities.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident)

@@ -303,9 +303,9 @@ Partial Module modReports
                 Next
                 EntityGUIDString = EntityGUIDString & ")"
                 ' The finished list, parentheses included, is the filter value for the
-                ' ByEntityGUID lookup, so the closing parenthesis must be appended before this
+                ' ByGUIDList lookup, so the closing parenthesis must be appended before this
                 ' call.
-                tmpEntityList.DBFind(True, FinancialEntityList.DBFindEnum.ByGUID, EntityGUIDString, 0, 0)
+                tmpEntityList.DBFind(True, FinancialEntityList.DBFindEnum.ByGUIDList, EntityGUIDString, 0, 0)
                 Dim rptInmateVisits As New rptAllInmateVisits
                 rptInmateVisits.Visits = Visits
                 rptInmateVisits.Users = tmpUsers
@@ -341,7 +341,7 @@ Partial Module modReports
                     EntityGUIDString = EntityGUIDString & ",'" & tmpEntity.EntityGUID.ToString & "'"
                 Next
                 EntityGUIDString = EntityGUIDString & ")"
-                tmpEntityList.DBFind(True, FinancialEntityList.DBFindEnum.ByGUID, EntityGUIDString, 0, 0)
+                tmpEntityList.DBFind(True, FinancialEntityList.DBFindEnum.ByGUIDList, EntityGUIDString, 0, 0)
                 Dim rptInmateVisits As New rptAllInmateVisits
                 rptInmateVisits.Visits = Visits
                 rptInmateVisits.Users = tmpUsers
@@ -378,7 +378,7 @@ Partial Module modReports
                     EntityGUIDString = EntityGUIDString & ",'" & tmpEntity.EntityGUID.ToString & "'"
                 Next
                 EntityGUIDString = EntityGUIDString & ")"
-                tmpEntityList.DBFind(True, FinancialEntityList.DBFindEnum.ByGUID, EntityGUIDString, 0, 0)
+                tmpEntityList.DBFind(True, FinancialEntityList.DBFindEnum.ByGUIDList, EntityGUIDString, 0, 0)
                 Dim rptInmateVisits As New rptAllInmateVisits
                 rptInmateVisits.Visits = Visits
                 rptInmateVisits.Users = tmpUsers

@@ -271,7 +271,7 @@ Partial Module modReports
         Dim Funds As New FinancialEntityList
         Funds.DBFind(True, FinancialEntityList.DBFindEnum.SiteFunds, 0)
         Dim Accounts As New AccountList
-        Accounts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.LIAB_RESIDENT_BALANCES)
+        Accounts.DBFind(True, AccountList.DBFindEnum.AllByNumber, AccountList.AccountType.LIAB_RESIDENT_BALANCES)
         Report.Accounts = Accounts
         Report.Funds = Funds
         ShowTitled(Destination, Report, "Fund Summary", PeriodSubTitle(StartDate, EndDate, BankAccountID))
@@ -280,7 +280,7 @@ Partial Module modReports
     Public Sub RunResidentSummaryReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date, ByVal BankAccountID As Integer)
         Dim Report As New rptResidentSummary With {.StartDate = StartDate, .SinceDate = EndDate, .UseStartDate = True, .UseSinceDate = True, .BankAccountID = BankAccountID}
         Dim Accounts As New AccountList
-        Accounts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.LIAB_RESIDENT_BALANCES)
+        Accounts.DBFind(True, AccountList.DBFindEnum.AllByNumber, AccountList.AccountType.LIAB_RESIDENT_BALANCES)
         Report.Accounts = Accounts
         ShowTitled(Destination, Report, "Resident Summary", PeriodSubTitle(StartDate, EndDate, BankAccountID))
     End Sub

@@ -144,7 +144,7 @@ Partial Module modReports
     Public Sub RunINVCustomerSalesSummaryRpt(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Customers As FinancialEntityList, ByVal StartDate As Date, ByVal EndDate As Date, ByVal ShowCOGS As Boolean)
         Dim Report As New rptINVCustomerSales With {.SinceDate = StartDate, .EndDate = EndDate, .ShowCOGS = ShowCOGS}
         Dim Accounts As New AccountList
-        Accounts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.LIAB_RESIDENT_BALANCES)
+        Accounts.DBFind(True, AccountList.DBFindEnum.AllByNumber, AccountList.AccountType.LIAB_RESIDENT_BALANCES)
         Report.Accounts = Accounts
         Report.Customers = Customers
         Report.Transactions = CustomerInvoices(Customers, StartDate, EndDate)

@@ -21,7 +21,7 @@ Partial Module modReports
 
         Dim AccountEntityIDs As New List(Of Integer)
         Dim Accounts As New libLockdown.AccountList
-        Accounts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.LIAB_RESIDENT_BALANCES)
+        Accounts.DBFind(True, AccountList.DBFindEnum.AllByNumber, AccountList.AccountType.LIAB_RESIDENT_BALANCES)
 
         For Each a As libLockdown.Account In Accounts
             AccountEntityIDs.Add(a.EntityID)
@@ -317,9 +317,9 @@ Partial Module modReports
         For Each R As libLockdown.FinancialEntity In residentList
             Console.WriteLine(R.DisplayNameID)
         Next
-        dailyBalanceAccountList.DBFind(True, AccountList.DBFindEnum.AllByType, "2000")
+        dailyBalanceAccountList.DBFind(True, AccountList.DBFindEnum.AllByNumber, "2000")
         Dim debts As New AccountList
-        debts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.ASSET_RESIDENT_DEBT)
+        debts.DBFind(True, AccountList.DBFindEnum.AllByNumber, AccountList.AccountType.ASSET_RESIDENT_DEBT)
 
         ' Maps each entity to the type of its earliest matching transaction written at or after
         ' MaxDayDate(EndDate). Hashtable.Add throws if one entity returns two rows with the same

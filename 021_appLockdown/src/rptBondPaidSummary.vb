@@ -1063,7 +1063,8 @@ Public Class rptBondPaidSummary
             ' it.
             PDTransactions.DBFind(True, TransactionList.DBFindEnum.TransactionsByTypeEntityDate, Transaction.TransactionType.PaperBond, 0, _CurrentDate.Date, MaxDayDate(_CurrentDate))
 
-            BillingDetailTransactions.DBFind(True, TransactionList.DBFindEnum.TransactionsByParentTransactionIDList, BondPaidTransaction.BuildParentTransIDList)
+            ' The parents of the day's payments (the receipts or billings they were paid from).
+            BillingDetailTransactions.DBFind(True, TransactionList.DBFindEnum.TransactionIDInList, BondPaidTransaction.BuildParentTransIDList)
             '     ******* End of open the ledger for the action that happened on date *****      
 
             '     ******* open the ledger for the dates that connect to report date *****      

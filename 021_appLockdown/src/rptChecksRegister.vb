@@ -112,7 +112,7 @@ Public Class rptChecksRegister
 	Private Sub rptTransactions_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.ReportStart
 		'Get beginning balance...
 		Dim accounts As New AccountList
-		accounts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.ASSET_BANK_ACCOUNT)
+		accounts.DBFind(True, AccountList.DBFindEnum.AllByNumber, AccountList.AccountType.ASSET_BANK_ACCOUNT)
 		Dim bankAccounts As New BankAccountList
 		If _BankAccountID = 0 Then
 			'All funds...

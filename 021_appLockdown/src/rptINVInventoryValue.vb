@@ -629,7 +629,7 @@ Public Class rptINVInventoryValue
         For Each fe As FinancialEntity In _InventoryLocations
             _ProductAccounts.DBFindInventoryAccounts(False, 0, fe.EntityID)
         Next fe
-        _InventoryAssetAccts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.ASSET_INVENTORY)
+        _InventoryAssetAccts.DBFind(True, AccountList.DBFindEnum.AllByNumber, AccountList.AccountType.ASSET_INVENTORY)
         ' _AccountChanges is loaded only when an end date is used, and Detail_Format reads it only
         ' in that same case.
         If _UseEndDate Then

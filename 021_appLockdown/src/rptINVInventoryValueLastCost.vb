@@ -30,7 +30,7 @@ Public Class rptINVInventoryValueLastCost
             ' before any rerun. The inventory asset accounts loaded next are used only when
             ' UseEndDate is on.
             _ProductEnumerator = _Products.GetEnumerator()
-            _InventoryAssetAccts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.ASSET_INVENTORY)
+            _InventoryAssetAccts.DBFind(True, AccountList.DBFindEnum.AllByNumber, AccountList.AccountType.ASSET_INVENTORY)
         End Set
     End Property
 

@@ -153,9 +153,9 @@ Public Class rptINVOnsiteCOGS
 		_BeginAccountChanges.SinceDate = StartDate
 		_EndAccountChanges.SinceDate = EndDate
 
-		_ProductAccounts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.INCOME_CUSTOMERSITE_SALES)
-		_ProductAccounts.DBFind(False, AccountList.DBFindEnum.AllByType, AccountList.AccountType.INVENTORY_QTY_CUSTOMER_SALES)
-		_ProductAccounts.DBFind(False, AccountList.DBFindEnum.AllByType, AccountList.AccountType.EXPENSE_COGS)
+		_ProductAccounts.DBFind(True, AccountList.DBFindEnum.AllByNumber, AccountList.AccountType.INCOME_CUSTOMERSITE_SALES)
+		_ProductAccounts.DBFind(False, AccountList.DBFindEnum.AllByNumber, AccountList.AccountType.INVENTORY_QTY_CUSTOMER_SALES)
+		_ProductAccounts.DBFind(False, AccountList.DBFindEnum.AllByNumber, AccountList.AccountType.EXPENSE_COGS)
 
 		_BeginAccountChanges.LoadChangesByAccountID(Globals.GlobalSettings.Database, False, 0, 99)
 		_EndAccountChanges.LoadChangesByAccountID(Globals.GlobalSettings.Database, False, 0, 99)

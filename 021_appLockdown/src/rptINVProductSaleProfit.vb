@@ -128,14 +128,14 @@ Public Class rptINVProductSaleProfit
             ' Sales accounts are loaded only when actual sales are shown. Resident price reads
             ' invoice details instead.
             If Not _ShowResidentPrice Then
-                _CustProdSalesAccts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.INCOME_CUSTOMERSITE_SALES)
+                _CustProdSalesAccts.DBFind(True, AccountList.DBFindEnum.AllByNumber, AccountList.AccountType.INCOME_CUSTOMERSITE_SALES)
             Else
                 _FilteredCustProdSalesAccts = Nothing
             End If
             ' COGS accounts are loaded only for plain cost. Average cost is worked out from the
             ' inventory accounts.
             If Not _ShowAvgCost Then
-                _COGSAccts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.EXPENSE_COGS)
+                _COGSAccts.DBFind(True, AccountList.DBFindEnum.AllByNumber, AccountList.AccountType.EXPENSE_COGS)
             Else
                 _COGSAccts = Nothing
             End If

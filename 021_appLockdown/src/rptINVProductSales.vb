@@ -81,7 +81,7 @@ Public Class rptINVProductSales
             ' The enumerator is taken here, so FetchData has nothing to walk until Products is
             ' set.
             _ProductEnumerator = _Products.GetLockedEnumerator
-            _CustProdSalesAccts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.INCOME_CUSTOMERSITE_SALES)
+            _CustProdSalesAccts.DBFind(True, AccountList.DBFindEnum.AllByNumber, AccountList.AccountType.INCOME_CUSTOMERSITE_SALES)
         End Set
 
         Get

@@ -107,8 +107,8 @@ Public Class rptINVProductSalesCOGS
             _ProductEnumerator = _Products.GetLockedEnumerator
 
             If Globals.GlobalSettings.UserOptions.HandheldEnable("") = False Then
-                _CustProdSalesAccts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.INCOME_CUSTOMERSITE_SALES)
-                _COGSAccts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.EXPENSE_COGS)
+                _CustProdSalesAccts.DBFind(True, AccountList.DBFindEnum.AllByNumber, AccountList.AccountType.INCOME_CUSTOMERSITE_SALES)
+                _COGSAccts.DBFind(True, AccountList.DBFindEnum.AllByNumber, AccountList.AccountType.EXPENSE_COGS)
                 CustomerFilter()
 
             Else

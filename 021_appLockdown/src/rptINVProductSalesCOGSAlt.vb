@@ -181,8 +181,8 @@ Public Class rptINVProductSalesCOGSAlt
 
             Dim TransactionList As TransactionList
             If GlobalSettings.UserOptions.HandheldEnable = False Then
-                _CustProdSalesAccts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.INCOME_CUSTOMERSITE_SALES)
-                _COGSAccts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.EXPENSE_COGS)
+                _CustProdSalesAccts.DBFind(True, AccountList.DBFindEnum.AllByNumber, AccountList.AccountType.INCOME_CUSTOMERSITE_SALES)
+                _COGSAccts.DBFind(True, AccountList.DBFindEnum.AllByNumber, AccountList.AccountType.EXPENSE_COGS)
                 CustomerFilter()
             Else
                 TransactionList = New TransactionList

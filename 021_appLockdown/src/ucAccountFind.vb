@@ -423,9 +423,9 @@ Partial Public Class ucAccountFind
                 End If
             Else
                 ' A new search is flagged while fewer than _SearchChars characters are typed, or
-                ' once the text no longer equals the selected item's text.
+                ' once the text no longer equals the selected item's text (or no item is selected).
                 If Me.Text.Trim.Length - Me.SelectionLength < Me._SearchChars _
-                    OrElse (Me.SelectedIndex >= 0 AndAlso Me.Text <> Me.SelectedItem.DisplayText) _
+                    OrElse (Me.SelectedIndex < 0 OrElse Me.Text <> Me.SelectedItem.DisplayText) _
                 Then
                     Me._bSearchNeeded = True
                 End If

@@ -96,7 +96,8 @@ Partial Public Class ucInmate
             MsgBox("The Resident ID must be filled in.", MsgBoxStyle.Exclamation, "Resident")
             Return False
         End If
-        If meBirthdate.Text.Trim.Length > 0 AndAlso Not IsDate(meBirthdate.Text) Then
+        ' A blank date field still shows its mask's separators.
+        If meBirthdate.Text.Trim(" "c, "/"c).Length > 0 AndAlso Not IsDate(meBirthdate.Text) Then
             MsgBox("The birthdate is not a valid date.", MsgBoxStyle.Exclamation, "Resident")
             meBirthdate.Focus()
             Return False

@@ -233,7 +233,7 @@ Partial Public Class ucResBalancePrinting
         Dim Residents As FinancialEntityList = GetResidents(SubTitle)
         If ByHousing Then Residents.ActivateFilter("", HousingFilter, DataViewRowState.CurrentRows)
         Dim Accounts As New AccountList
-        Accounts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.LIAB_RESIDENT_BALANCES)
+        Accounts.DBFind(True, AccountList.DBFindEnum.AllByNumber, AccountList.AccountType.LIAB_RESIDENT_BALANCES)
         Dim BalanceDate As Date = If(IndigentsOnly, dtIndigentDate.Value, dtBalanceEnd.Value)
         Report.Residents = Residents
         Report.Accounts = Accounts
@@ -273,7 +273,7 @@ Partial Public Class ucResBalancePrinting
             Children.DBFind(False, TransactionList.DBFindEnum.ChildTransactions, Release.TransactionID)
         Next
         Dim Accounts As New AccountList
-        Accounts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.LIAB_RESIDENT_BALANCES)
+        Accounts.DBFind(True, AccountList.DBFindEnum.AllByNumber, AccountList.AccountType.LIAB_RESIDENT_BALANCES)
         Dim SubTitle As String = PrintedSubTitle()
         Dim Report As New rptReleasesBetweenDates With {.DateStart = StartDate, .DateEnd = EndDate}
         Report.Residents = GetResidents(SubTitle)

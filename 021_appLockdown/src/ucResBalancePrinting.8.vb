@@ -133,7 +133,7 @@ Partial Public Class ucResBalancePrinting
             Payments.DBFind(True, TransactionList.DBFindEnum.ActiveBillPaymentsByEntityIDList, Residents.BuildEntityIDListString)
         End If
         Dim Accounts As New AccountList
-        Accounts.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.LIAB_RESIDENT_BALANCES)
+        Accounts.DBFind(True, AccountList.DBFindEnum.AllByNumber, AccountList.AccountType.LIAB_RESIDENT_BALANCES)
         Dim Report As New rptOldDebtCollection With {.StartDate = StartDate, .EndDate = EndDate, .Residents = Residents, .Accounts = Accounts, .OpenTransactions = Bills}
         Report.Transactions = Payments
         Report.Title = "Old Resident Debt Collection"

@@ -370,7 +370,7 @@ Public Class ucResidentDebtCollectionList
                     ' shows the error.
                     tempEntity = productFundList.Item(0)
                     fundSubEntities.DBFind(True, FinancialEntityList.DBFindEnum.ExternalFunds, tempEntity.LedgerReference)
-                    payableAccountList.DBFind(True, AccountList.DBFindEnum.AllByType, AccountList.AccountType.LIAB_RESIDENT_PAYABLES)
+                    payableAccountList.DBFind(True, AccountList.DBFindEnum.AllByNumber, AccountList.AccountType.LIAB_RESIDENT_PAYABLES)
                     ' Limits payables to the sub-accounts of this fund's ledger.
                     payableAccountList.ActivateFilter("SubAccountKey = " & tempEntity.LedgerReference)
 

@@ -309,14 +309,14 @@ Partial Public Class ucResidentOrders
     End Sub
 
     Private Sub ShowOrderCreditScreen()
-        Me._ucOrderCredit = DirectCast(DirectCast(Me.ParentForm, Form1).DisplayStack.ShowScreen(DisplayStack.DisplayScreenEnum.OrderCredit), ucOrderCredit)
+        Me._ucOrderCredit = DirectCast(DirectCast(Me.ParentForm, Form1).DisplayStack.ShowScreen(DisplayStack.DisplayScreenEnum.OrderCredit, False), ucOrderCredit)
         ' Resident must be assigned before Start on the shown screen.
         Me._ucOrderCredit.Resident = _CurrentEntity
         Me._ucOrderCredit.Start()
     End Sub
 
     Private Sub ShowOrderEditScreen()
-        Me._ucOrderEntry = DirectCast(DirectCast(Me.ParentForm, Form1).DisplayStack.ShowScreen(DisplayStack.DisplayScreenEnum.Orders), ucOrders)
+        Me._ucOrderEntry = DirectCast(DirectCast(Me.ParentForm, Form1).DisplayStack.ShowScreen(DisplayStack.DisplayScreenEnum.Orders, False), ucOrders)
         Me._ucOrderEntry.Resident = _CurrentEntity
         ' This is reached only when _IsCredit is False, so the order screen always gets False.
         Me._ucOrderEntry.IsCredit = _IsCredit

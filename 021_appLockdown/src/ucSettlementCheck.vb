@@ -616,7 +616,7 @@ Public Class ucSettlementCheck
                     ' Second pass. It adds savings held in the From account for residents
                     ' whose primary bank is the To account and whose savings bank is the From
                     ' account. The first pass's filter leaves these residents out.
-                    accounts.DBFind(True, libLockdown.AccountList.DBFindEnum.AllByType, libLockdown.AccountList.AccountType.LIAB_RESIDENT_BALANCES)
+                    accounts.DBFind(True, libLockdown.AccountList.DBFindEnum.AllByNumber, libLockdown.AccountList.AccountType.LIAB_RESIDENT_BALANCES)
                     For Each balanceAccount In accounts
                         AmtList = New ArrayList
                         AmtList.Add(0)

@@ -377,7 +377,7 @@ Partial Public Class ucVoidTransaction
             Dim anyLocked As Boolean = False
             Dim rowBad As Boolean = False
             Dim baList As New BankAccountList
-            baList.DBFind(BankAccountList.DBFindEnum.ByID, "gimme dem accounts")
+            baList.DBFind(BankAccountList.DBFindEnum.All, "gimme dem accounts")
 
             For rowIndex = 0 To gridTransactions.Selected.Rows.Count - 1
                 ' The grid row's Index is used as the position in Transactions, so grid rows must

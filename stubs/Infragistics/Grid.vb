@@ -1997,6 +1997,50 @@ Namespace Global.Infragistics.Win.UltraWinGrid
         Last
     End Enum
 
+    ''' <summary>A property of a list's items as a cell reads it: a getter that throws gives no value.</summary>
+    Friend NotInheritable Class ReadSafeProperty
+        Inherits PropertyDescriptor
+        Private ReadOnly _inner As PropertyDescriptor
+        Public Sub New(inner As PropertyDescriptor)
+            MyBase.New(inner)
+            _inner = inner
+        End Sub
+        Public Overrides Function GetValue(component As Object) As Object
+            Try
+                Return _inner.GetValue(component)
+            Catch ex As Exception
+                Return Nothing
+            End Try
+        End Function
+        Public Overrides Sub SetValue(component As Object, value As Object)
+            _inner.SetValue(component, value)
+        End Sub
+        Public Overrides Function CanResetValue(component As Object) As Boolean
+            Return _inner.CanResetValue(component)
+        End Function
+        Public Overrides Sub ResetValue(component As Object)
+            _inner.ResetValue(component)
+        End Sub
+        Public Overrides Function ShouldSerializeValue(component As Object) As Boolean
+            Return _inner.ShouldSerializeValue(component)
+        End Function
+        Public Overrides ReadOnly Property ComponentType As Type
+            Get
+                Return _inner.ComponentType
+            End Get
+        End Property
+        Public Overrides ReadOnly Property IsReadOnly As Boolean
+            Get
+                Return _inner.IsReadOnly
+            End Get
+        End Property
+        Public Overrides ReadOnly Property PropertyType As Type
+            Get
+                Return _inner.PropertyType
+            End Get
+        End Property
+    End Class
+
     ''' <summary>A sortable view over a plain list: the same items, in the order last sorted by.</summary>
     Friend NotInheritable Class SortableListView
         Implements IBindingList, ITypedList
@@ -2104,7 +2148,8 @@ Namespace Global.Infragistics.Win.UltraWinGrid
         End Function
 
         Public Function GetItemProperties(listAccessors As PropertyDescriptor()) As PropertyDescriptorCollection Implements ITypedList.GetItemProperties
-            Return UltraGrid.ItemProperties(_source)
+            ' An item's property that throws when read shows as an empty cell.
+            Return New PropertyDescriptorCollection(UltraGrid.ItemProperties(_source).Cast(Of PropertyDescriptor).Select(Function(p) CType(New ReadSafeProperty(p), PropertyDescriptor)).ToArray())
         End Function
         Public Function GetListName(listAccessors As PropertyDescriptor()) As String Implements ITypedList.GetListName
             Return ""

@@ -31,9 +31,6 @@ Public Class PhoneCallBalanceTests
         ' The connector serves the site's first inventory location; orders are sales to the default sale fund.
         OpenSite.OpenEntity("Commissary", FinancialEntity.EntityGroupEnum.Inventory, 0)
         Dim sales As FinancialEntity = OpenSite.OpenEntity("Commissary Sales", FinancialEntity.EntityGroupEnum.SiteFund, 0)
-        ' The site funds cache (FinancialEntityList.DBFindEnum.SiteFunds) lists the funds of sub group DebitAgency.
-        sales.ResidentSubGroup = CType(FinancialEntity.FundSubGroups.DebitAgency, FinancialEntity.ResidentSubGroups)
-        sales.DBUpdate()
         ' The connector's service user (config.ini names none, so the default), with the password the connector logs in with and the site's facility.
         Dim service As New User With {.UserName = Globals.GlobalSettings.StationConfig.ServiceUserName, .FirstName = "Phone", .LastName = "Connector", .Password = "<service-user-password>", .IsActive = True, .DefaultFacilityID = Globals.GlobalSettings.CurrentFacility.FacilityID}
         service.DBNew(Nothing)

@@ -58,7 +58,6 @@ Public Class ResidentOrderTests
         Detail.DBNew()
 
         Dim Fund As FinancialEntity = NewEntity("Commissary", FinancialEntity.EntityGroupEnum.SiteFund)
-        Fund.ResidentSubGroup = CType(FinancialEntity.FundSubGroups.DebitAgency, FinancialEntity.ResidentSubGroups)
         Fund.CustomerID = Site.EntityID
         Fund.InventoryID = Inventory.EntityID
         Fund.OpenEntity(Globals.GlobalSettings.Database, 0L, Transaction.AddTypeEnum.Normal, "", False, Now, Now, "", 0L, 0L, False)

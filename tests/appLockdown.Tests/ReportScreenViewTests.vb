@@ -1,0 +1,102 @@
+Imports System.Reflection
+
+''' <summary>
+''' More report screens' View buttons, each opening the report of one choice in the viewer, with a
+''' row made here where the report lists one: the debt payments, cash drawer, money receipt,
+''' deposit, check, write-off, invoice and TRIP reports (whose finds TransactionList lacked), the
+''' all-transactions report behind its "are you sure" prompt, and the property reports of a site
+''' with an inventory location.
+''' </summary>
+<Collection("Program")>
+Public Class ReportScreenViewTests
+
+    Public Sub New(ByVal Program As ProgramFixture)
+    End Sub
+
+    <Fact>
+    Public Sub ReportScreensViewTheReportOfEachChoice()
+        Dim Name As String = "RSV" & Guid.NewGuid.ToString("N").Substring(0, 6)
+        ' A resident paid in at the front desk drawer, billed by a fund and paying the bill.
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity(Name, FinancialEntity.EntityGroupEnum.Resident, 1000)
+        Dim Fund As FinancialEntity = OpenSite.OpenEntity("F" & Name, FinancialEntity.EntityGroupEnum.SiteFund, 0)
+        Resident.BillInternal(Nothing, Fund, 400, "Haircut", Transaction.BillTypeEnum.SalesFees, CInt(OpenSite.Bank.BankAccountID), 0, Date.Now, Date.Now)
+        ' The property screens report on the site's inventory location.
+        Dim Locations As New FinancialEntityList
+        Locations.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory)
+        If Locations.Count = 0 Then OpenSite.OpenEntity("Property Room", FinancialEntity.EntityGroupEnum.Inventory, 0)
+
+        Dim Window As New ScreenEntries
+        Dim Failed As New List(Of String)
+        Dim Seen As New List(Of String)
+        Dim Record As Func(Of Form, Boolean) = ReportScreenTests.Record(Seen)
+        ' A prompt that asks whether to run a long report is answered Yes, as the user would.
+        Window.OnDialog = Function(f As Form)
+                              Record(f)
+                              Dim Yes As Button = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes OrElse b.Text.Replace("&", "") = "Yes")
+                              If Yes Is Nothing OrElse Not Seen.Last.Contains("Are you sure") Then Return False
+                              Yes.PerformClick()
+                              Return True
+                          End Function
+        Try
+            ' menu key | report screen | the check box of the report | text the report shows
+            For Each Entry As String In {"Fund Reports|ucFundPrinting|chkDebtPayments|" & Name, "Fund Reports|ucFundPrinting|chkTRIPDebtSummary|TRIP Debt Summary",
+                                          "Fund Reports|ucFundPrinting|chkProfitSweptIn|Fund Sweeps", "Fund Reports|ucFundPrinting|chkACHCollections|ACH",
+                                          "Fund Reports|ucFundPrinting|chkCashDisbursements|Cash Disbursements", "Tag Reports|ucTagPrinting|chkChecks|Remittance Checks",
+                                          "Audit|ucAuditPrinting|chkCashDrawerTotals|Front Desk", "Audit|ucAuditPrinting|chkAllReceipts|" & Name,
+                                          "Audit|ucAuditPrinting|chkMoneyReceiptAdd|" & Name, "Audit|ucAuditPrinting|chkMoneyReceiptsACHDeposits|ACH Deposits",
+                                          "Audit|ucAuditPrinting|chkOutstandingDeposits|Outstanding Deposits", "Audit|ucAuditPrinting|chkChecksVoided|Voided Checks",
+                                          "Audit|ucAuditPrinting|chkFundChecks|Fund Checks",
+                                          "Audit|ucAuditPrinting|chkWRDDTransactions|Direct Deposit", "Audit|ucAuditPrinting|chkDebtWriteoff|Debt Write-offs",
+                                          "Audit|ucAuditPrinting|chkInvoiceSalesByLocation|Invoice Sales",
+                                          "ISBA Reporting|ucISBAPrinting|chkAllMoneyReceipts|" & Name, "PRITANIX Reports|ucPRITANIXReporting|chkCashReport|" & Name,
+                                          "PropertyReports|ucPropertyReports|chkActiveProperty|Property"}
+                Dim p As String() = Entry.Split("|"c)
+                Seen.Clear()
+                Try
+                    Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, p(0)))
+                    Dim Screen As Control = Window.TopScreen()
+                    If Screen Is Nothing OrElse Screen.GetType.Name <> p(1) Then
+                        Failed.Add(Entry & ": showed " & If(Screen Is Nothing, "nothing", Screen.GetType.Name) & " " & String.Join("; ", Seen))
+                        Continue For
+                    End If
+                    ' The fund screens report on the fund picked in their account finder.
+                    Dim PickFund As MethodInfo = Screen.GetType.GetMethod("UcAccountFind1_AccountSelected", BindingFlags.NonPublic Or BindingFlags.Instance)
+                    If PickFund IsNot Nothing Then PickFund.Invoke(Screen, {Fund, True})
+                    For Each Box As CheckBox In Boxes(Screen)
+                        Box.Checked = Box.Name = p(2)
+                    Next
+                    ' Some screens show a report's error in a popup that does not wait.
+                    Dim Earlier As frmMsgPopup() = Application.OpenForms.OfType(Of frmMsgPopup).ToArray
+                    Window.Watch(Sub() MainWindowTests.Find(Of Button)(Screen, "cmdView").PerformClick())
+                    For Each Popup As frmMsgPopup In Application.OpenForms.OfType(Of frmMsgPopup).Except(Earlier).ToArray
+                        Seen.Add("Exception " & Popup.Title)
+                        Popup.Close()
+                    Next
+                    Dim Top As Control = Window.TopScreen()
+                    Dim Text As String = ""
+                    If TypeOf Top Is ucReportViewer Then Text = String.Join(" ", MainWindowTests.Find(Of GrapeCity.ActiveReports.Viewer.Win.Viewer)(Top, "Viewer1").Document.Pages.Select(Function(Page) Page.GetText()))
+                    ' The report shows its text, and no error shows while it is laid out.
+                    If Not Text.Contains(p(3)) OrElse Seen.Any(Function(d) d.Contains("Exception")) Then Failed.Add(Entry & ": View showed " & If(Top Is Nothing, "nothing", Top.GetType.Name) & " [" & Text & "] " & String.Join("; ", Seen))
+                Catch ex As Exception
+                    Failed.Add(Entry & ": " & ex.GetType.Name & " " & ex.Message & " " & ex.StackTrace.Split(CChar(vbLf)).FirstOrDefault)
+                End Try
+                While Window.MainForm.DisplayStack.IsDisplayActive
+                    Window.MainForm.DisplayStack.CloseScreen()
+                End While
+            Next
+            Assert.True(Failed.Count = 0, String.Join(vbLf, Failed))
+        Finally
+            Window.Close()
+        End Try
+    End Sub
+
+    Private Shared Iterator Function Boxes(ByVal Parent As Control) As IEnumerable(Of CheckBox)
+        For Each c As Control In Parent.Controls
+            If TypeOf c Is CheckBox Then Yield DirectCast(c, CheckBox)
+            For Each b As CheckBox In Boxes(c)
+                Yield b
+            Next
+        Next
+    End Function
+
+End Class

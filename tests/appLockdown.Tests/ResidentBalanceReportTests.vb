@@ -1,0 +1,70 @@
+Imports GrapeCity.ActiveReports.Document
+Imports GrapeCity.ActiveReports.Viewer.Win
+Imports Infragistics.Win.UltraWinEditors
+
+''' <summary>
+''' The resident balance report run from the resident report screen (ucResBalancePrinting, opened
+''' from its main-window entry): its View button runs rptResidentBalances over the residents of
+''' the chosen list type and sort into the report viewer.
+''' </summary>
+<Collection("Program")>
+Public Class ResidentBalanceReportTests
+
+    Public Sub New(ByVal Program As ProgramFixture)
+    End Sub
+
+    <Fact>
+    Public Sub BalanceReportListsTheResidentsWithTheirBalances()
+        OpenSite.OpenEntity("Whitcombe", FinancialEntity.EntityGroupEnum.Resident, 56789)
+        OpenSite.OpenEntity("Balfour", FinancialEntity.EntityGroupEnum.Resident, 1234)
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Window.OnDialog = ReportScreenTests.Record(Seen)
+        Try
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "ResidentReports"))
+            Dim Screen As Control = Window.TopScreen()
+            Assert.IsType(Of ucResBalancePrinting)(Screen)
+            ' Current residents, by name, the balances by ID report.
+            MainWindowTests.Find(Of UltraComboEditor)(Screen, "cmbListType").SelectedIndex = 1
+            MainWindowTests.Find(Of UltraOptionSet)(Screen, "optSort").CheckedIndex = 1
+            MainWindowTests.Find(Of CheckBox)(Screen, "chkBalanceByID").Checked = True
+            Window.Watch(Sub() MainWindowTests.Find(Of Button)(Screen, "cmdView").PerformClick())
+
+            Dim Viewer As Control = Window.TopScreen()
+            Assert.True(TypeOf Viewer Is ucReportViewer, "View showed " & If(Viewer Is Nothing, "nothing", Viewer.GetType.Name) & " " & String.Join("; ", Seen))
+            Dim Document As SectionDocument = MainWindowTests.Find(Of Viewer)(Viewer, "Viewer1").Document
+            Dim Text As String = String.Join(vbLf, Document.Pages.Select(Function(p) p.GetText()))
+            Dim Lines As String() = Text.Split(CChar(vbLf))
+            Assert.True(Lines.Any(Function(l) l.Contains("Balfour")) AndAlso Lines.Any(Function(l) l.Contains("Whitcombe")), Text & " " & String.Join("; ", Seen))
+            Dim Balfour As String = Lines.First(Function(l) l.Contains("Balfour"))
+            Dim Whitcombe As String = Lines.First(Function(l) l.Contains("Whitcombe"))
+            Assert.Contains("12.34", Balfour)
+            Assert.Contains("567.89", Whitcombe)
+            ' By name: Balfour comes before Whitcombe.
+            Assert.True(Array.IndexOf(Lines, Balfour) < Array.IndexOf(Lines, Whitcombe), Text)
+        Finally
+            While Window.MainForm.DisplayStack.IsDisplayActive
+                Window.MainForm.DisplayStack.CloseScreen()
+            End While
+            Window.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Print runs the report and starts its document on the report's printer with the pages it
+    ''' made (under Mono with no printer installed the job goes no further than its start).
+    ''' </summary>
+    <Fact>
+    Public Sub PrintStartsTheReportsDocumentWithItsPages()
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("Hargreave", FinancialEntity.EntityGroupEnum.Resident, 0)
+        Dim Residents As New FinancialEntityList
+        Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Resident.EntityID)
+        Dim Report As New rptResidentLocations With {.Residents = Residents, .Title = "Resident Locations", .SubTitle = ""}
+        Dim Started As String = Nothing
+        AddHandler Report.Document.Printer.BeginPrint, Sub(s, e) Started = String.Join(vbLf, Report.Document.Pages.Select(Function(p) p.GetText()))
+        modPrinting.ShowReport(modPrinting.ViewPrintEnum.Print, Report)
+        Assert.NotNull(Started)
+        Assert.Contains("Hargreave", Started)
+    End Sub
+
+End Class

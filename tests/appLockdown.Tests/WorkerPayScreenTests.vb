@@ -1,0 +1,60 @@
+Imports System.Reflection
+Imports Infragistics.Win.UltraWinGrid
+Imports Infragistics.Win.UltraWinToolbars
+
+''' <summary>
+''' Residents › Resident Payroll › Worker Pay, clicked through Form1's own handler, lists the
+''' facility's workers: a resident assigned to a job with unpaid days shows with the job, the pay
+''' grade and the days.
+''' </summary>
+<Collection("Program")>
+Public Class WorkerPayScreenTests
+
+    Public Sub New(ByVal Program As ProgramFixture)
+    End Sub
+
+    <Fact>
+    Public Sub WorkerPayListsTheFacilitysWorkers()
+        Dim Facility As Integer = Globals.GlobalSettings.CurrentFacility.FacilityID
+        Dim Worker As FinancialEntity = OpenSite.OpenEntity("WRK" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 0)
+        Dim Job As ResidentWorkerJob = New ResidentWorkerJobList().NewResidentWorkerJob
+        Job.Name = "LAUNDRY"
+        Job.IsActive = True
+        Job.DefaultDays = 5
+        Job.FacilityID = Facility
+        Job.DBNew()
+        Dim Grade As JobPayGrade = New JobPayGradesList().NewJobPayGrades
+        Grade.JobID = Job.ResidentWorkerJobID
+        Grade.Name = "WASHER"
+        Grade.GradeLevel = 1
+        Grade.PayRateDaily = 300
+        Grade.IsActive = True
+        Grade.DBNew()
+        Dim Assignment As JobAssignment = Worker.CreateJobAssignment(Job, Grade, Facility)
+        Assignment.UnpaidDaysWorked = 3
+        Assignment.DBNew(Nothing)
+
+        Dim Window As New ScreenEntries
+        Try
+            Dim Manager As UltraToolbarsManager = DirectCast(GetType(Form1).GetField("_UltraToolbarsManager1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Window.MainForm), UltraToolbarsManager)
+            Dim Shown As New List(Of String)
+            Window.OnDialog = Function(f As Form)
+                                  Shown.Add(f.Text)
+                                  Return False
+                              End Function
+            Window.Watch(Sub() GetType(Form1).GetMethod("UltraToolbarsManager1_ToolClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Window.MainForm, {Manager, New ToolClickEventArgs(Manager.Tools("Worker Pay"))}))
+            Assert.Empty(Shown)
+            Dim Screen As ucSimpleWorkerPayment = DirectCast(Window.TopScreen(), ucSimpleWorkerPayment)
+            Dim Grid As UltraGrid = MainWindowTests.Find(Of UltraGrid)(Screen, "gridAssignments")
+            Dim Row As UltraGridRow = Enumerable.Range(0, Grid.Rows.Count).Select(Function(i) Grid.Rows(i)).Single(Function(r) CInt(r.Cells("EntityID").Value) = Worker.EntityID)
+            Assert.False(Row.Hidden)
+            Assert.Equal(Worker.Name, CStr(Row.Cells("Resident").Value))
+            Assert.Equal("LAUNDRY", CStr(Row.Cells("JobName").Value))
+            Assert.Equal("WASHER", CStr(Row.Cells("Paygrade").Value))
+            Assert.Equal(3, CInt(Row.Cells("UnpaidDaysWorked").Value))
+        Finally
+            Window.Close()
+        End Try
+    End Sub
+
+End Class
