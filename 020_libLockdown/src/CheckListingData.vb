@@ -2,7 +2,7 @@
 ''' One check of the check listing (rptCheckListing and the CheckListing spreadsheet). Amount is in
 ''' cents.
 ''' </summary>
-Public Class CheckListingData
+Public Structure CheckListingData
     Public Property DateTime As Date
     Public Property CheckNumber As Long
     Public Property ResidentID As String
@@ -13,4 +13,4 @@ Public Class CheckListingData
     Public Property Comment As String
     Public Property Amount As Long
     Public Property Void As String
-End Class
+End Structure

@@ -44,6 +44,7 @@ Public Class ContactList
         EntityIDListAndType
         ByIDList
         ByEntityIDAndTypeIncludeInactive
+        ReleaseToContactIDList
     End Enum
 
     ''' <summary>
@@ -134,6 +135,11 @@ Public Class ContactList
             Case DBFindEnum.ByIDList
                 If Not IsSafeIDList(Value.ToString) Then Throw New ArgumentException("Invalid ID list.")
                 db.AddSelectParameter(" IsActive = 1 AND ContactID IN " + Value.ToString, 0, ParamTestEnum.Passthrough)
+                db.DBSelectQuery(ClearRecords, _ds, DataAdapter)
+            Case DBFindEnum.ReleaseToContactIDList
+                ' The contacts debit cards were released to, by a list such as "(-1,5,9)" from
+                ' DebitReleaseList.BuildReleaseToContactIDList.
+                db.AddSelectParameter("ContactID", Value, ParamTestEnum.InList)
                 db.DBSelectQuery(ClearRecords, _ds, DataAdapter)
         End Select
     End Function

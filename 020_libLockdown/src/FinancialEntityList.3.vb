@@ -622,11 +622,12 @@ Partial Public Class FinancialEntityList
         Return returnList
     End Function
     Public Function BuildEntityIDListString() As String
-        ' "(-1,id,id...)" for an InList search; -1 keeps the list valid when it is empty.
-        Dim sList As String = "(-1"
+        ' "(id,id...)", which the contact finds' ID-list check passes; "(-1)" when empty, so the
+        ' IN list stays valid and matches no entity (0 stands for "none" in some tables).
+        Dim sList As String = ""
         For Each fe As FinancialEntity In Me
             sList &= "," & fe.EntityID
         Next
-        Return sList & ")"
+        Return "(" & If(sList.Length = 0, "-1", sList.Substring(1)) & ")"
     End Function
 End Class

@@ -281,6 +281,43 @@ Public Class ResidentProperty
 		End Set
 	End Property
 
+	' The property screen's grid names these fields among its columns (it hides them).
+	Public ReadOnly Property UserIDFacilityReceived() As Integer
+		Get
+			Return CInt(_row("UserIDFacilityReceived"))
+		End Get
+	End Property
+
+	Public ReadOnly Property IsRetired() As Boolean
+		Get
+			Return CBool(_row("IsRetired"))
+		End Get
+	End Property
+
+	Public ReadOnly Property IsPropertyDeleted() As Boolean
+		Get
+			Return CBool(_row("IsPropertyDeleted"))
+		End Get
+	End Property
+
+	Public ReadOnly Property DatePosted() As Date
+		Get
+			Return _row.DatePosted
+		End Get
+	End Property
+
+	Public ReadOnly Property IsReturned() As Boolean
+		Get
+			Return CBool(_row("IsReturned"))
+		End Get
+	End Property
+
+	Public ReadOnly Property UserIDUpdate() As Integer
+		Get
+			Return _row.UserIDUpdate
+		End Get
+	End Property
+
 	''' <summary>
 	''' The transaction the item was sold or billed with (column TransID); 0 for none.
 	''' </summary>

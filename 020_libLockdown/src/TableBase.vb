@@ -100,8 +100,9 @@ Public Class TableBase
 		If db Is Nothing Then db = Globals.GlobalSettings.Database
 		Try
 			db.JoinTransaction()
-			Validate()
+			' DBNewPrep first: it sets what Validate may read, such as a new drawer's ledger reference.
 			DBNewPrep()
+			Validate()
 			Dim rows() As DataRow = {_Baserow}
 			DBSave(rows)
 			DBNewPost()

@@ -35,8 +35,9 @@ Partial Public Class Transaction
         Dim EL As New FinancialEntityList
         EL.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Bill.PrimaryEntityID)
         Dim Payer As FinancialEntity = EL.Item(0)
-        EL.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Bill.SecEntityID)
-        Dim Payee As FinancialEntity = EL.Item(0)
+        Dim PayeeList As New FinancialEntityList
+        PayeeList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Bill.SecEntityID)
+        Dim Payee As FinancialEntity = PayeeList.Item(0)
 
         Dim db As clDatabase.Database = GlobalSettings.Database
         Try

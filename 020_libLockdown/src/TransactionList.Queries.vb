@@ -143,6 +143,18 @@ Partial Public Class TransactionList
                 db.DBSelectQuery(ClearRecords, _ds, Adapter)
                 Return True
 
+            Case DBFindEnum.TransactionIDInListOrderBySecEntityLoc2Loc4
+                ' The transactions of the ID list, in the order of their secondary account's
+                ' housing (its Location2, then Location4), e.g. pay stubs by housing.
+                Dim IDList As String = CStr(Value).Trim
+                If Not IDList.StartsWith("(") Then IDList = "(" & IDList & ")"
+                db.AddJoinParameter("Transactions.SecEntityID", "Entities.EntityID")
+                db.AddSelectParameter("Transactions.TransactionID", IDList, ParamTestEnum.InList)
+                db.AddSelectParameter("Entities.Location2", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Ascending)
+                db.AddSelectParameter("Entities.Location4", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Ascending)
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
+
             Case DBFindEnum.ByEntityID_ALL
                 ' The entity may stand on either side of the transaction.
                 db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
@@ -299,6 +311,56 @@ Partial Public Class TransactionList
                 db.DBSelectQuery(ClearRecords, _ds, Adapter)
                 Return True
 
+            Case DBFindEnum.MoneyReceiptsByUser, DBFindEnum.ChecksVoidsByUser, DBFindEnum.CashDisbursementsByUser, DBFindEnum.ActiveBillsByUser
+                ' One kind of the transactions of the staged period written by the user Value (0:
+                ' the user the user reports stage): money receipts, checks and their voids, cash
+                ' disbursements, or the bills still open.
+                If Value IsNot Nothing AndAlso CLng(Value) > 0 Then db.AddSelectParameter("UserID", Value)
+                Select Case Type
+                    Case DBFindEnum.MoneyReceiptsByUser : db.AddSelectParameter("TransactionType", Transaction.TransactionType.Add)
+                    Case DBFindEnum.ChecksVoidsByUser : db.AddSelectParameter("TransactionType", "(" & CInt(Transaction.TransactionType.Check) & "," & CInt(Transaction.TransactionType.CheckVoid) & ")", ParamTestEnum.InList)
+                    Case DBFindEnum.CashDisbursementsByUser : db.AddSelectParameter("TransactionType", Transaction.TransactionType.CashDisbursement)
+                    Case DBFindEnum.ActiveBillsByUser
+                        db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bill)
+                        db.AddSelectParameter("IsCleared", 0)
+                        db.AddSelectParameter("IsVoided", 0)
+                End Select
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
+
+            Case DBFindEnum.PhoneTransactionList
+                ' The transactions of the account Value on either side, but its opening, closing
+                ' and release, newest first; DBFindTop runs the same search for a number of rows.
+                db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                db.AddSelectParameter("PrimaryEntityID", Value, ParamTestEnum.Equal, OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("SecEntityID", Value, ParamTestEnum.Equal, OrderCriteriaEnum.None, False, 1)
+                db.AddSelectParameter("TransactionType", "(" & CInt(Transaction.TransactionType.OpenEntity) & "," & CInt(Transaction.TransactionType.OpenChildAccount) & "," & CInt(Transaction.TransactionType.CloseEntity) & "," & CInt(Transaction.TransactionType.ResidentRelease) & ")", ParamTestEnum.NotInList)
+                db.AddSelectParameter("DatePosted", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Descending)
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
+
+            Case DBFindEnum.dbfResidentDebtBillingInPeriod
+                ' The bills a resident's debt transfer made to the fund Value (each bill's parent is
+                ' the ResidentDebtTransfer); the period and bank accounts come from the longer
+                ' DBFind overload.
+                db.AddSelectParameter("SecEntityID", Value)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bill)
+                db.AddSelectParameter(" ParentTransactionID IN (SELECT Transfers.TransactionID FROM Transactions Transfers WHERE Transfers.TransactionType = " & CInt(Transaction.TransactionType.ResidentDebtTransfer) & ")", 0, ParamTestEnum.Passthrough)
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
+
+            Case DBFindEnum.EntityInvoices
+                ' The live invoices the account Value made (its sales).
+                db.AddSelectParameter("PrimaryEntityID", Value)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.Invoice)
+                db.AddSelectParameter("IsVoided", 0)
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
+
+            ' The live transfers (bill payments) made under the transaction Value, e.g. those of a
+            ' credit bill.
+            Case DBFindEnum.dbfFindTransfersBy : ByField = "ParentTransactionID" : ItemType = Transaction.TransactionType.BillPayment : LiveOnly = True
+
             Case DBFindEnum.CustomerInvoicesByEntityIDActivePosted
                 db.AddSelectParameter("TransactionType", Transaction.TransactionType.CustomerInvoice)
                 db.AddSelectParameter("PrimaryEntityID", Value)
@@ -346,6 +408,17 @@ Partial Public Class TransactionList
                 db.AddSelectParameter("PrimaryEntityID", Value)
                 db.AddSelectParameter("TransactionType", Transaction.TransactionType.CustomerInvoice)
                 db.AddSelectParameter("IsPosted", 1)
+                db.DBSelectQuery(ClearRecords, _ds, Adapter)
+                Return True
+
+            Case DBFindEnum.CustomerInvoicesPostedByEntityIDNoCollect, DBFindEnum.CustomerInvoicesPostedByEntityIDOnlyCollect
+                ' The customer's posted invoices, without or only its collect orders (whose detail
+                ' carries IsCollect), over the period the longer overloads stage.
+                db.AddJoinParameter("Transactions.TransactionID", "TransactionDetails.TransactionID")
+                db.AddSelectParameter("PrimaryEntityID", Value)
+                db.AddSelectParameter("TransactionType", Transaction.TransactionType.CustomerInvoice)
+                db.AddSelectParameter("IsPosted", 1)
+                db.AddSelectParameter("TransactionDetails.IsCollect", If(Type = DBFindEnum.CustomerInvoicesPostedByEntityIDOnlyCollect, 1, 0))
                 db.DBSelectQuery(ClearRecords, _ds, Adapter)
                 Return True
 

@@ -848,15 +848,42 @@ Partial Module modReports
 
     ''' <summary>The pay stubs of the payroll paychecks given.</summary>
     Public Sub RunPayStubReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Paychecks As TransactionList)
-        ShowTitled(Destination, New rptInmatePayrollDetails With {.Transactions = Paychecks}, "Pay Stubs", "Printed: " & Date.Today.ToLongDateString)
+        ShowTitled(Destination, PayStubs(Paychecks), "Pay Stubs", "Printed: " & Date.Today.ToLongDateString)
     End Sub
+
+    ''' <summary>
+    ''' The payroll details report of the paychecks with what it reads beside them, as the payroll
+    ''' details by resident report is given them: the paid residents (their secondary account), the
+    ''' paychecks' payroll details and job assignments, the jobs, pay grades and users.
+    ''' </summary>
+    Private Function PayStubs(ByVal Paychecks As TransactionList) As rptInmatePayrollDetails
+        Dim Residents As New FinancialEntityList
+        Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, Paychecks.BuildSecEntityIDList)
+        Dim Details As New PayrollDetailList
+        Details.DBFind(True, PayrollDetailList.DBFindEnum.ByTransactionIDList, Paychecks.BuildTransactionIDList)
+        Dim Assignments As New JobAssignmentsList
+        Assignments.DBFind(True, JobAssignmentsList.DBFindEnum.ByIDList, Paychecks.BuildJobAssignmentIDList, 0)
+        Dim Jobs As New ResidentWorkerJobList
+        Jobs.DBFind(True, ResidentWorkerJobList.DBFindEnum.All, 0, 0)
+        Dim Grades As New JobPayGradesList
+        Grades.DBFind(True, JobPayGradesList.DBFindEnum.All, 0)
+        Dim Users As New UserList
+        Users.DBFind(UserList.DBFindEnum.AllUsers, 0)
+        Return New rptInmatePayrollDetails With {.Transactions = Paychecks, .Residents = Residents, .PayrollDetails = Details, .JobAssignments = Assignments, .Jobs = Jobs, .PayGrades = Grades, .Users = Users}
+    End Function
 
     ''' <summary>The pay stubs of every payroll paycheck in the period, by resident or by housing.</summary>
     Public Sub RunPayStubReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date, ByVal ByHousing As Boolean)
         Dim Paychecks As New TransactionList
         Paychecks.DBFind(True, TransactionList.DBFindEnum.BillsByBillType, Transaction.BillTypeEnum.ResidentPayroll)
-        Paychecks.ActivateFilter("IsVoided = 0 AND DatePosted >= '" & StartDate & "' AND DatePosted <= '" & EndDate & "'", If(ByHousing, "SecEntityLoc1 ASC, SecEntityLoc2 ASC, SecEntityLoc3 ASC, SecEntityLoc4 ASC, DatePosted ASC", "PrimaryEntityID ASC, DatePosted ASC"), DataViewRowState.CurrentRows)
-        ShowTitled(Destination, New rptInmatePayrollDetails With {.Transactions = Paychecks}, If(ByHousing, "Pay Stubs By Housing", "Pay Stubs"), TransactionSubtitle(StartDate, EndDate))
+        Paychecks.ActivateFilter("IsVoided = 0 AND DatePosted >= '" & StartDate & "' AND DatePosted <= '" & EndDate & "'", "PrimaryEntityID ASC, DatePosted ASC", DataViewRowState.CurrentRows)
+        ' By housing, the paychecks are found again in the order of their resident's housing.
+        If ByHousing Then
+            Dim IDList As String = Paychecks.BuildTransactionIDList
+            Paychecks = New TransactionList
+            Paychecks.DBFind(True, TransactionList.DBFindEnum.TransactionIDInListOrderBySecEntityLoc2Loc4, IDList)
+        End If
+        ShowTitled(Destination, PayStubs(Paychecks), If(ByHousing, "Pay Stubs By Housing", "Pay Stubs"), TransactionSubtitle(StartDate, EndDate))
     End Sub
 
     ''' <summary>The work assignments of the facility not paid for the period.</summary>

@@ -149,7 +149,7 @@ Partial Module modReports
         For Each Check As Transaction In Checks
             Payees.DBFind(False, FinancialEntityList.DBFindEnum.EntityID, Check.PrimaryEntityID)
         Next
-        Contacts.DBFind(ContactList.DBFindEnum.EntityIDList, Payees)
+        If Payees.Count > 0 Then Contacts.DBFind(ContactList.DBFindEnum.EntityIDList, Payees.BuildEntityIDListString)
         Details.DBFind(Checks, TransactionDetailList.DBFindListEnum.ByTransactionID)
         Report.PrimaryEntities = Payees
         Report.Contacts = Contacts
@@ -256,6 +256,8 @@ Partial Module modReports
         Users.DBFind(UserList.DBFindEnum.AllUsers, 0)
         Dim Residents As New FinancialEntityList
         Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident)
+        ' The report copies the receipts' details (their money order and check lines) when given them.
+        Receipts.LoadDetailList()
         Report.Transactions = Receipts
         Report.Users = Users
         Report.Residents = Residents
@@ -877,11 +879,15 @@ Partial Module modReports
         ShowTitled(Destination, Report, "User Billing", User.UserName & vbCrLf & TransactionSubtitle(StartDate, EndDate))
     End Sub
 
-    ''' <summary>One user's sign-in attempts in the period.</summary>
+    ''' <summary>One user's sign-in attempts in the period; every user's when the screen has no user chosen (Nothing).</summary>
     Public Sub RunUserAuthenticationsReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal User As User, ByVal StartDate As Date, ByVal EndDate As Date)
         Dim Attempts As New UserAuthList
-        Attempts.DBFindWithDate(True, UserAuthList.DBFindEnum.AllForUserByDate, StartDate, EndDate, User.UserID)
-        ShowTitled(Destination, New rptUserAuth With {.UserAuths = Attempts}, "User Sign-ins", User.UserName & vbCrLf & TransactionSubtitle(StartDate, EndDate))
+        If User Is Nothing Then
+            Attempts.DBFindWithDate(True, UserAuthList.DBFindEnum.AllByDate, StartDate, EndDate, 0)
+        Else
+            Attempts.DBFindWithDate(True, UserAuthList.DBFindEnum.AllForUserByDate, StartDate, EndDate, User.UserID)
+        End If
+        ShowTitled(Destination, New rptUserAuth With {.UserAuths = Attempts}, "User Sign-ins", If(User Is Nothing, "All Users", User.UserName) & vbCrLf & TransactionSubtitle(StartDate, EndDate))
     End Sub
 
 #End Region

@@ -67,7 +67,7 @@ Partial Module modReports
     Private Function CustomerInvoices(ByVal Customers As FinancialEntityList, ByVal StartDate As Date, ByVal EndDate As Date, Optional ByVal Credits As Boolean = False) As TransactionList
         Dim Invoices As New TransactionList
         Invoices.DBFind(True, If(Credits, TransactionList.DBFindEnum.CustomerInvoiceCredits, TransactionList.DBFindEnum.CustomerInvoicesAllPosted), 0, 0, StartDate, EndDate, -1, -1, Nothing)
-        If Customers IsNot Nothing AndAlso Customers.Count > 0 Then Invoices.ActivateFilter("PrimaryEntityID IN (" & Customers.BuildEntityIDListString & ")", "DatePosted ASC", DataViewRowState.CurrentRows)
+        If Customers IsNot Nothing AndAlso Customers.Count > 0 Then Invoices.ActivateFilter("PrimaryEntityID IN " & Customers.BuildEntityIDListString, "DatePosted ASC", DataViewRowState.CurrentRows)
         Return Invoices
     End Function
 

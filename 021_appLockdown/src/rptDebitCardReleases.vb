@@ -67,7 +67,7 @@ Public Class rptDebitCardReleases
             Next
 
             _Contacts = New ContactList
-            _Contacts.DBFind(ContactList.DBFindEnum.ByIDList, _DebitReleases.BuildReleaseToContactIDList)
+            _Contacts.DBFind(ContactList.DBFindEnum.ReleaseToContactIDList, _DebitReleases.BuildReleaseToContactIDList)
 
             ' The web lookup runs only when some release needs it. Otherwise _CardGUIDs stays an
             ' empty Hashtable.

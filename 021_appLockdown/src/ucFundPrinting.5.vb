@@ -180,10 +180,10 @@ Partial Public Class ucFundPrinting
         Next
     End Sub
 
-    ''' <summary>The phone time the residents bought and were refunded in the period.</summary>
+    ''' <summary>The phone time the residents bought from the site's phone card fund and were refunded in the period.</summary>
     Private Sub RunDebitTimePhoneReport(ByVal Destination As modPrinting.ViewPrintEnum)
         Dim Phone As New TransactionList
-        Phone.DBFind(True, TransactionList.DBFindEnum.PhoneTransactionList, 0, 0, _StartDate, _EndDate, -1, -1, _BankAccounts)
+        Phone.DBFind(True, TransactionList.DBFindEnum.PhoneTransactionList, GlobalSettings.UserOptions.PhoneCardFund, 0, _StartDate, _EndDate, -1, -1, _BankAccounts)
         Dim rpt As New rptTransactions With {.StartDate = _StartDate, .EndDate = _EndDate, .GroupByPrimaryEntity = True}
         rpt.Transactions = Phone
         rpt.Title = "Debit Time Summary"

@@ -683,8 +683,10 @@ Namespace Global.Infragistics.Win.UltraWinGrid
         Public Sub New(key As String, index As Integer, valueList As Object, id As Integer, sortIndicator As Object, autoSize As Object)
             Me.New(key)
         End Sub
+        ''' <summary>The designer's unbound column (key and unbound index): no data property binds to it.</summary>
         Public Sub New(key As String, index As Integer)
             Me.New(key)
+            IsUnbound = True
         End Sub
         Public Sub New(key As String, index As Integer, valueList As Object, id As Integer, sortIndex As Integer, a As Integer, b As Integer, sortIndicator As SortIndicator, flag As Boolean)
             Me.New(key)
@@ -696,6 +698,7 @@ Namespace Global.Infragistics.Win.UltraWinGrid
         Public ReadOnly Property Header As HeaderBase
         Friend Property View As DataGridViewColumn
         Friend Property IsBound As Boolean
+        Friend Property IsUnbound As Boolean
 
         Public ReadOnly Property Index As Integer
             Get
@@ -1399,6 +1402,7 @@ Namespace Global.Infragistics.Win.UltraWinGrid
                 For Each p As PropertyDescriptor In props
                     If GetType(IList).IsAssignableFrom(p.PropertyType) AndAlso p.PropertyType IsNot GetType(Byte()) Then Continue For
                     Dim col As UltraGridColumn = band.Columns.Find(p.Name)
+                    If col IsNot Nothing AndAlso col.IsUnbound Then Continue For
                     If col Is Nothing Then
                         col = New UltraGridColumn(p.Name)
                         col.Band = band

@@ -84,7 +84,7 @@ Public Class LockdownServiceTests
         _Fixture.LogIn()
         Dim Drawers As New CashDrawerList
         Drawers.DBFind(CashDrawerList.DBFindEnum.All, 0)
-        Dim Drawer As CashDrawer = Drawers.Cast(Of CashDrawer).First(Function(d) d.Name = "Front Desk")
+        Dim Drawer As CashDrawer = Drawers.Cast(Of CashDrawer).First(Function(d) d.Name = "Cash Drawer #1")
         Globals.GlobalSettings.CashDrawer = Drawer
         OpenSite.OpenEntity("COUNT1", FinancialEntity.EntityGroupEnum.Resident, 1500)
         Dim Clerks As New UserList

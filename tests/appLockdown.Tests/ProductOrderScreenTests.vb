@@ -46,16 +46,6 @@ Public Class ProductOrderScreenTests
     ''' location the Products screen stocks.
     ''' </summary>
     Private Shared Sub SetUpCommissary()
-        ' New products start in group 0, which a new site's first run seeds ("Site Items").
-        If Globals.GlobalSettings.SiteProductGroups.Find(ProductGroupList.FindEnum.ByGroupCode, 0) Is Nothing Then
-            Dim Group As ProductGroup = New ProductGroupList().NewProductGroup
-            Group.Name = "Site Items"
-            Group.GroupCode = 0
-            Group.MaxItemCode = 999
-            Group.SitePurchaseLimit = -1
-            Group.DBNew(Nothing)
-            Globals.GlobalSettings.LoadSiteProducts()
-        End If
         Dim Locations As New FinancialEntityList
         Locations.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory)
         Dim Location As FinancialEntity

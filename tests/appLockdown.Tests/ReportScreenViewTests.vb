@@ -42,7 +42,7 @@ Public Class ReportScreenViewTests
             For Each Entry As String In {"Fund Reports|ucFundPrinting|chkDebtPayments|" & Name, "Fund Reports|ucFundPrinting|chkTRIPDebtSummary|TRIP Debt Summary",
                                           "Fund Reports|ucFundPrinting|chkProfitSweptIn|Fund Sweeps", "Fund Reports|ucFundPrinting|chkACHCollections|ACH",
                                           "Fund Reports|ucFundPrinting|chkCashDisbursements|Cash Disbursements", "Tag Reports|ucTagPrinting|chkChecks|Remittance Checks",
-                                          "Audit|ucAuditPrinting|chkCashDrawerTotals|Front Desk", "Audit|ucAuditPrinting|chkAllReceipts|" & Name,
+                                          "Audit|ucAuditPrinting|chkCashDrawerTotals|Cash Drawer #1", "Audit|ucAuditPrinting|chkAllReceipts|" & Name,
                                           "Audit|ucAuditPrinting|chkMoneyReceiptAdd|" & Name, "Audit|ucAuditPrinting|chkMoneyReceiptsACHDeposits|ACH Deposits",
                                           "Audit|ucAuditPrinting|chkOutstandingDeposits|Outstanding Deposits", "Audit|ucAuditPrinting|chkChecksVoided|Voided Checks",
                                           "Audit|ucAuditPrinting|chkFundChecks|Fund Checks",

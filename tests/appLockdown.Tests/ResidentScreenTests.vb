@@ -61,7 +61,7 @@ Public Class ResidentScreenTests
                 "E|EditInmate|ucInmate", "M|Resident Accounts|ucInmate",
                 "E|ResidentHousing|ucResHousing", "M|Resident Housing|ucResHousing",
                 "M|Merge Accounts|frmResidentMerge", "M|Restrictions|ucRestriction", "E|PreBooking|frmPreBookingMerge",
-                "M|PerDiemInvoicing|ucPerDiemReports",
+                "M|PerDiemInvoicing|ucPerDiemReports", "M|PerDiemCustomers|ucINVCustomers",
                 "M|Groups|ucPropertyGroups", "M|Property|ucResidentProperty",
                 "M|PropertyLocations|frmPropertyLocationEdit", "M|Property Kits|frmPropertyKitsEdit",
                 "M|JobEdit|ucResidentJobEdit", "M|Job Assignment|ucJobAssignments",

@@ -49,18 +49,14 @@ Public Module OpenSite
         Globals.GlobalSettings.CurrentUser = Clerk
         Globals.GlobalSettings.LoadFacilityByID(Facility.FacilityID)
 
-        ' The site's bank account and this station's cash drawer on it, as the banking set-up screens make them.
+        ' The site's bank account and cash drawer, as a new site's first run makes them.
         Dim Banks As New BankAccountList
-        Bank = Banks.NewBankAccount
-        Bank.AccountName = "Operating"
-        Bank.AccountNumber = 12345678
-        Bank.DBNew()
+        Banks.DBFind(BankAccountList.DBFindEnum.All, 0)
+        Bank = Banks.Item(0)
         Globals.GlobalSettings.LoadBankAccounts()
         Dim Drawers As New CashDrawerList
-        Dim Drawer As CashDrawer = Drawers.NewCashDrawer
-        Drawer.Name = "Front Desk"
-        Drawer.BankAccountID = Bank.BankAccountID
-        Drawer.DBNew()
+        Drawers.DBFind(CashDrawerList.DBFindEnum.All, 0)
+        Dim Drawer As CashDrawer = Drawers.Item(0)
         Globals.GlobalSettings.CashDrawer = Drawer
     End Sub
 

@@ -57,7 +57,7 @@ Public Class ResidentOrderTests
         Detail.PriceListID = Prices.PriceListID
         Detail.DBNew()
 
-        Dim Fund As FinancialEntity = NewEntity("Commissary", FinancialEntity.EntityGroupEnum.SiteFund)
+        Dim Fund As FinancialEntity = NewEntity("Jail Store", FinancialEntity.EntityGroupEnum.SiteFund)
         Fund.CustomerID = Site.EntityID
         Fund.InventoryID = Inventory.EntityID
         Fund.OpenEntity(Globals.GlobalSettings.Database, 0L, Transaction.AddTypeEnum.Normal, "", False, Now, Now, "", 0L, 0L, False)
