@@ -1025,10 +1025,13 @@ Partial Module modReports
     Public Sub RunInvoiceReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Fund As FinancialEntity, ByVal StartDate As Date, ByVal EndDate As Date, ByVal BankAccounts As BankAccountList, ByVal RunMode As InvoiceRunModeEnum)
         Dim Invoices As New TransactionList
         Invoices.DBFind(True, TransactionList.DBFindEnum.EntityInvoices, Fund.EntityID, 0, StartDate, EndDate, -1, -1, BankAccounts)
-        Select Case RunMode
-            Case InvoiceRunModeEnum.Local : Invoices.ActivateFilter("IsOnsite = 1", "DatePosted ASC", DataViewRowState.CurrentRows)
-            Case InvoiceRunModeEnum.Online : Invoices.ActivateFilter("IsOnsite = 0", "DatePosted ASC", DataViewRowState.CurrentRows)
-        End Select
+        If RunMode <> InvoiceRunModeEnum.All Then
+            ' Local (onsite) and online invoices are told apart by the IsOnsite flag of each transaction's invoice.
+            Dim Kept As New InvoiceList
+            Kept.DBFind(InvoiceList.DBFindEnum.ByInvoiceIDList, Invoices.BuildInvoiceIDList)
+            Kept.ActivateFilter("IsOnsite = " & If(RunMode = InvoiceRunModeEnum.Local, "True", "False"), "", DataViewRowState.CurrentRows)
+            Invoices.ActivateFilter("InvoiceID IN " & Kept.BuildInvoiceIDList, "DatePosted ASC", DataViewRowState.CurrentRows)
+        End If
         Dim Report As New rptInvoices
         Report.Transactions = Invoices
         ShowTitled(Destination, Report, Fund.DisplayName & " " & RunMode.ToString & " Invoices", TransactionSubtitle(StartDate, EndDate) & GetReportBankAccountSubtitle(BankAccounts))

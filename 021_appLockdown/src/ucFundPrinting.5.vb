@@ -87,7 +87,10 @@ Partial Public Class ucFundPrinting
     ''' <summary>The credits the fund gave in the period, to residents only or to every account.</summary>
     Private Sub RunResidentCreditReport(ByVal Destination As modPrinting.ViewPrintEnum, Optional ByVal ResidentOnly As Boolean = True, Optional ByVal WithComments As Boolean = False)
         Dim TList As New TransactionList
-        TList.DBFind(True, TransactionList.DBFindEnum.dbfBillingInPeriod, _Fund.EntityID, 0, _StartDate, _EndDate, -1, -1, _BankAccounts, cmbTags.SelectedItem.DataValue)
+        ' A fund's credits are the live bills the fund itself pays (it is their primary entity), the
+        ' account credited being their secondary entity (as AllActiveFundCredits finds them).
+        TList.DBFind(True, TransactionList.DBFindEnum.ByEntityID_Primary, _Fund.EntityID, 0, _StartDate, _EndDate, -1, -1, _BankAccounts, cmbTags.SelectedItem.DataValue)
+        TList.ActivateFilter("TransactionType = " & CInt(Transaction.TransactionType.Bill) & " AND IsVoided = 0", "DatePosted ASC", DataViewRowState.CurrentRows)
         Dim rpt As Object = If(WithComments, CObj(New rptBillingWithComments), New rptBilling)
         Dim GroupStr As String = String.Empty
         Dim GroupList As RestrictionList = GetGroupsFromPicker(clbGroups, GroupStr)

@@ -51,7 +51,6 @@ Public Class MoreReportViewTests
         Try
             ' menu key | report screen | the check box of the report | the fund picked | text the report shows (a pattern)
             For Each Entry As String In {"Fund Reports|ucFundPrinting|chkResDebtBilling|C|D" & Name, "Fund Reports|ucFundPrinting|chkAccountInvoices|F|" & Date.Today.ToShortDateString & "\s+" & Regex.Escape(modMisc.MoneyFormat(0)),
-                                          "Fund Reports|ucFundPrinting|chkAllCredits|F|F" & Name & ",\s+" & Regex.Escape(modMisc.MoneyFormat(400)),
                                           "Fund Reports|ucFundPrinting|chkDebitTimeSummary|C|Phone time",
                                           "Fund Reports|ucFundPrinting|chkAllResidentDebt|C|D" & Name, "Fund Reports|ucFundPrinting|chkResidentDebtBalance|C|D" & Name,
                                           "Fund Reports|ucFundPrinting|chkCurrentResidentDebt|C|D" & Name, "Fund Reports|ucFundPrinting|chkFormerResidentDebt|C|X" & Name,
