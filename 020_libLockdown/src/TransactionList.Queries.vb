@@ -303,20 +303,14 @@ Partial Public Class TransactionList
                 db.DBSelectQuery(ClearRecords, _ds, Adapter)
                 Return True
 
-            Case DBFindEnum.AllTransactionsByUser
-                ' Every transaction of the staged period written by the user Value (0: any user);
-                ' the Fix Mistakes list passes the user here, the user reports stage it.
-                If Value IsNot Nothing AndAlso CLng(Value) > 0 Then db.AddSelectParameter("UserID", Value)
-                db.AddSelectParameter("TransactionID", 0, ParamTestEnum.GreaterThan)
-                db.DBSelectQuery(ClearRecords, _ds, Adapter)
-                Return True
-
-            Case DBFindEnum.MoneyReceiptsByUser, DBFindEnum.ChecksVoidsByUser, DBFindEnum.CashDisbursementsByUser, DBFindEnum.ActiveBillsByUser
-                ' One kind of the transactions of the staged period written by the user Value (0:
-                ' the user the user reports stage): money receipts, checks and their voids, cash
-                ' disbursements, or the bills still open.
+            Case DBFindEnum.AllTransactionsByUser, DBFindEnum.MoneyReceiptsByUser, DBFindEnum.ChecksVoidsByUser, DBFindEnum.CashDisbursementsByUser, DBFindEnum.ActiveBillsByUser
+                ' The transactions of the staged period written by the user Value (0: any user, or
+                ' the user the user reports stage; the Fix Mistakes list passes the user here):
+                ' every one, or only the money receipts, checks and their voids, cash disbursements,
+                ' or the bills still open.
                 If Value IsNot Nothing AndAlso CLng(Value) > 0 Then db.AddSelectParameter("UserID", Value)
                 Select Case Type
+                    Case DBFindEnum.AllTransactionsByUser : db.AddSelectParameter("TransactionID", 0, ParamTestEnum.GreaterThan)
                     Case DBFindEnum.MoneyReceiptsByUser : db.AddSelectParameter("TransactionType", Transaction.TransactionType.Add)
                     Case DBFindEnum.ChecksVoidsByUser : db.AddSelectParameter("TransactionType", "(" & CInt(Transaction.TransactionType.Check) & "," & CInt(Transaction.TransactionType.CheckVoid) & ")", ParamTestEnum.InList)
                     Case DBFindEnum.CashDisbursementsByUser : db.AddSelectParameter("TransactionType", Transaction.TransactionType.CashDisbursement)
@@ -517,7 +511,7 @@ Partial Public Class TransactionList
                 ' The receipts that paid the bond Value: the parents of its live bond payments.
                 Dim Payments As New TransactionList
                 Payments.DBFind(True, DBFindEnum.BondPaymentsForBondIDNoVoids, Value)
-                db.AddSelectParameter("TransactionID", "(0" & String.Concat(Payments.Cast(Of Transaction).Select(Function(t) "," & t.ParentTransactionID)) & ")", ParamTestEnum.InList)
+                db.AddSelectParameter("TransactionID", Payments.BuildParentTransIDList, ParamTestEnum.InList)
                 db.DBSelectQuery(ClearRecords, _ds, Adapter)
                 Return True
 

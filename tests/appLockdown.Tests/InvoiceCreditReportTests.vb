@@ -43,7 +43,7 @@ Public Class InvoiceCreditReportTests
                 Dim Screen As Control = Window.TopScreen()
                 Screen.GetType.GetMethod("UcAccountFind1_AccountSelected", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Screen, {Fund, True})
                 If p(1) <> "" Then MainWindowTests.Find(Of Infragistics.Win.Misc.UltraLabel)(Screen, "lblInvoiceDetail").Text = p(1)
-                For Each Box As CheckBox In Boxes(Screen)
+                For Each Box As CheckBox In ReportScreenViewTests.Boxes(Screen)
                     Box.Checked = Box.Name = p(0)
                 Next
                 Window.Watch(Sub() MainWindowTests.Find(Of Button)(Screen, "cmdView").PerformClick())
@@ -66,14 +66,5 @@ Public Class InvoiceCreditReportTests
             Window.Close()
         End Try
     End Sub
-
-    Private Shared Iterator Function Boxes(ByVal Parent As Control) As IEnumerable(Of CheckBox)
-        For Each c As Control In Parent.Controls
-            If TypeOf c Is CheckBox Then Yield DirectCast(c, CheckBox)
-            For Each b As CheckBox In Boxes(c)
-                Yield b
-            Next
-        Next
-    End Function
 
 End Class

@@ -86,7 +86,7 @@ Public Class MoreReportViewTests
                             If DirectCast(Customers.Items(i).DataValue, FinancialEntity).EntityID = Customer.EntityID Then Customers.SelectedIndex = i
                         Next
                     End If
-                    For Each Box As CheckBox In Boxes(Screen)
+                    For Each Box As CheckBox In ReportScreenViewTests.Boxes(Screen)
                         Box.Checked = Box.Name = p(2)
                     Next
                     Dim Earlier As frmMsgPopup() = Application.OpenForms.OfType(Of frmMsgPopup).ToArray
@@ -112,14 +112,5 @@ Public Class MoreReportViewTests
             Window.Close()
         End Try
     End Sub
-
-    Private Shared Iterator Function Boxes(ByVal Parent As Control) As IEnumerable(Of CheckBox)
-        For Each c As Control In Parent.Controls
-            If TypeOf c Is CheckBox Then Yield DirectCast(c, CheckBox)
-            For Each b As CheckBox In Boxes(c)
-                Yield b
-            Next
-        Next
-    End Function
 
 End Class

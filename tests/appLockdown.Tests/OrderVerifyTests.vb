@@ -32,8 +32,7 @@ Public Class OrderVerifyTests
                                       Return True
                                   End Function
                 Window.Watch(Sub()
-                                 Dim Manager As UltraToolbarsManager = DirectCast(GetType(Form1).GetField("_UltraToolbarsManager1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Window.MainForm), UltraToolbarsManager)
-                                 Window.MainForm.GetType.GetMethod("UltraToolbarsManager1_ToolClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Window.MainForm, {Manager, New ToolClickEventArgs(Manager.Tools("Inventories"))})
+                                 ReportScreenTests.ClickMenu(Window.MainForm, "Inventories")
                                  Dim Screen As ucINVInventories = DirectCast(Window.TopScreen(), ucINVInventories)
                                  Handle(Screen, "cmdNew_Click")
                              End Sub)

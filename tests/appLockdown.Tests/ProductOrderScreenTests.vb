@@ -21,14 +21,9 @@ Public Class ProductOrderScreenTests
         End Try
     End Sub
 
-    Private Shared Function Find(Of T As Control)(ByVal Owner As Control, ByVal Name As String) As T
-        Return DirectCast(Owner.Controls.Find(Name, True).Single(), T)
-    End Function
-
     ''' <summary>Clicks the main window's menu entry through Form1's handler and returns the screen it opened.</summary>
     Private Shared Function OpenEntry(ByVal Window As ScreenEntries, ByVal Key As String) As Control
-        Dim Manager As UltraToolbarsManager = DirectCast(GetType(Form1).GetField("_UltraToolbarsManager1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Window.MainForm), UltraToolbarsManager)
-        Window.MainForm.GetType.GetMethod("UltraToolbarsManager1_ToolClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Window.MainForm, {Manager, New ToolClickEventArgs(Manager.Tools(Key))})
+        ReportScreenTests.ClickMenu(Window.MainForm, Key)
         Return Window.TopScreen()
     End Function
 
@@ -84,18 +79,18 @@ Public Class ProductOrderScreenTests
         If Handled.Contains(f) Then Return True
         If TypeOf f Is frmINVProductEdit AndAlso CType(f, frmINVProductEdit).Product.IsNew Then
             Handled.Add(f)
-            Find(Of Control)(f, "txtShortDescription").Text = "TOOTHPASTE"
-            Find(Of ucIntegerEdit)(f, "nmCode").Value = 7311
+            MainWindowTests.Find(Of Control)(f, "txtShortDescription").Text = "TOOTHPASTE"
+            MainWindowTests.Find(Of ucIntegerEdit)(f, "nmCode").Value = 7311
             Handle(f, "cmdSave_Click")
             Steps.Add("product")
         ElseIf TypeOf f Is frmINVProductEdit Then
             Handled.Add(f)
-            Find(Of Infragistics.Win.UltraWinEditors.UltraCheckEditor)(f, "chkOnsiteItem").Checked = True
+            MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraCheckEditor)(f, "chkOnsiteItem").Checked = True
             Handle(f, "cmdOnsitePricing_Click")
             Handle(f, "cmdSave_Click")
             Steps.Add("onsite item")
         ElseIf TypeOf f Is frmINVPriceListEdit Then
-            Dim Grid As UltraGrid = Find(Of UltraGrid)(f, "gridProducts")
+            Dim Grid As UltraGrid = MainWindowTests.Find(Of UltraGrid)(f, "gridProducts")
             Dim Row As UltraGridRow = Grid.Rows.Cast(Of UltraGridRow).FirstOrDefault(Function(r) CStr(r.Cells("ShortDescription").Value) = "TOOTHPASTE")
             ' The grid fills on the form's first timer tick.
             If Row Is Nothing Then Return True
@@ -154,15 +149,15 @@ Public Class ProductOrderScreenTests
                              Dim Residents As ucResidentOrders = DirectCast(Window.TopScreen(), ucResidentOrders)
                              Residents.GetType.GetMethod("UcAccountFind1_ResidentSelected", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Residents, {Resident, True})
                              Orders = DirectCast(Window.TopScreen(), ucOrders)
-                             Find(Of ucIntegerEdit)(Orders, "nmCode").Value = 7311
+                             MainWindowTests.Find(Of ucIntegerEdit)(Orders, "nmCode").Value = 7311
                              Handle(Orders, "nmCode_KeyPress", New KeyPressEventArgs(ChrW(13)))
                              Handle(Orders, "nmQty_KeyPress", New KeyPressEventArgs(ChrW(13)))
                          End Sub)
-            Dim Lines As List(Of UltraGridRow) = Find(Of UltraGrid)(Orders, "UltraGrid1").Rows.Cast(Of UltraGridRow).ToList()
+            Dim Lines As List(Of UltraGridRow) = MainWindowTests.Find(Of UltraGrid)(Orders, "UltraGrid1").Rows.Cast(Of UltraGridRow).ToList()
             Assert.Equal(1, Lines.Count)
             Assert.Equal("TOOTHPASTE", CStr(Lines(0).Cells("ProductShortDescription").Value))
             Assert.Equal(2.75, CDbl(Lines(0).Cells("DisplaySalePrice").Value))
-            Assert.Equal(MoneyFormat(275), Find(Of Control)(Orders, "lblSubtotal").Text)
+            Assert.Equal(MoneyFormat(275), MainWindowTests.Find(Of Control)(Orders, "lblSubtotal").Text)
             Handle(Orders, "CmdClose_Click")
         Finally
             While Window.MainForm.DisplayStack.IsDisplayActive
@@ -185,7 +180,7 @@ Public Class ProductOrderScreenTests
         Try
             Window.OnDialog = Function(f As Form)
                                   If Not TypeOf f Is frmINVCustomerEdit AndAlso Not TypeOf f Is frmINVVendorEdit Then Return False
-                                  Find(Of Control)(f, "txtName").Text = If(TypeOf f Is frmINVVendorEdit, "Crate Supply", "North Annex")
+                                  MainWindowTests.Find(Of Control)(f, "txtName").Text = If(TypeOf f Is frmINVVendorEdit, "Crate Supply", "North Annex")
                                   Handle(f, "cmdSave_Click")
                                   Return True
                               End Function
@@ -196,7 +191,7 @@ Public Class ProductOrderScreenTests
                              Customers = DirectCast(OpenEntry(Window, "Customers"), ucINVCustomers)
                              Handle(Customers, "cmdNew_Click")
                          End Sub)
-            Dim Listed = Function(Owner As Control, Grid As String) Find(Of UltraGrid)(Owner, Grid).Rows.Cast(Of UltraGridRow).Where(Function(r) Not r.Hidden).Select(Function(r) CStr(r.Cells("Name").Value)).ToList()
+            Dim Listed = Function(Owner As Control, Grid As String) MainWindowTests.Find(Of UltraGrid)(Owner, Grid).Rows.Cast(Of UltraGridRow).Where(Function(r) Not r.Hidden).Select(Function(r) CStr(r.Cells("Name").Value)).ToList()
             Assert.Contains("Crate Supply", Listed(Vendors, "gridVendors"))
             Assert.DoesNotContain("North Annex", Listed(Vendors, "gridVendors"))
             Assert.Contains("North Annex", Listed(Customers, "gridCustomers"))

@@ -90,7 +90,7 @@ Public Class ReportScreenViewTests
         End Try
     End Sub
 
-    Private Shared Iterator Function Boxes(ByVal Parent As Control) As IEnumerable(Of CheckBox)
+    Friend Shared Iterator Function Boxes(ByVal Parent As Control) As IEnumerable(Of CheckBox)
         For Each c As Control In Parent.Controls
             If TypeOf c Is CheckBox Then Yield DirectCast(c, CheckBox)
             For Each b As CheckBox In Boxes(c)

@@ -26,8 +26,7 @@ Public Class ResidentPropertyScreenTests
                                   Messages.Add(If(t Is Nothing, f.Text, CStr(t.GetValue(f))))
                                   Return False
                               End Function
-            Dim Manager As UltraToolbarsManager = DirectCast(GetType(Form1).GetField("_UltraToolbarsManager1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Window.MainForm), UltraToolbarsManager)
-            Window.Watch(Sub() GetType(Form1).GetMethod("UltraToolbarsManager1_ToolClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Window.MainForm, {Manager, New ToolClickEventArgs(Manager.Tools("Property"))}))
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Property"))
             Assert.Empty(Messages)
             ' The grid's hidden columns are the property's fields the screen names.
             Dim Grid As UltraGrid = MainWindowTests.Find(Of UltraGrid)(DirectCast(Window.TopScreen(), ucResidentProperty), "gridProperty")

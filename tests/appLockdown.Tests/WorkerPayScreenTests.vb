@@ -36,13 +36,12 @@ Public Class WorkerPayScreenTests
 
         Dim Window As New ScreenEntries
         Try
-            Dim Manager As UltraToolbarsManager = DirectCast(GetType(Form1).GetField("_UltraToolbarsManager1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Window.MainForm), UltraToolbarsManager)
             Dim Shown As New List(Of String)
             Window.OnDialog = Function(f As Form)
                                   Shown.Add(f.Text)
                                   Return False
                               End Function
-            Window.Watch(Sub() GetType(Form1).GetMethod("UltraToolbarsManager1_ToolClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Window.MainForm, {Manager, New ToolClickEventArgs(Manager.Tools("Worker Pay"))}))
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Worker Pay"))
             Assert.Empty(Shown)
             Dim Screen As ucSimpleWorkerPayment = DirectCast(Window.TopScreen(), ucSimpleWorkerPayment)
             Dim Grid As UltraGrid = MainWindowTests.Find(Of UltraGrid)(Screen, "gridAssignments")
