@@ -525,7 +525,7 @@ Partial Public Class TransactionList
                 If CLng(Value) = 0 Then
                     db.AddSelectParameter("TransactionDetails.DisburseTransactionID", 0)
                 Else
-                    db.AddSelectParameter("TransactionDetails.DisburseTransactionID", "(0" & String.Concat(Checks.Cast(Of Transaction).Select(Function(t) "," & t.TransactionID)) & ")", ParamTestEnum.InList)
+                    db.AddSelectParameter("TransactionDetails.DisburseTransactionID", Checks.BuildTransactionIDList, ParamTestEnum.InList)
                 End If
                 db.DBSelectQuery(ClearRecords, _ds, Adapter)
                 Return True
