@@ -10,7 +10,8 @@ passed=0; failed=0; rc=0
 for dll in tests/*/bin/Debug/*.Tests.dll; do
   [ -f "$dll" ] || continue
   out=$(mktemp)
-  timeout 900 mono "$runner" "$dll" -parallel none 2>&1 | tee "$out"
+  # A run that hangs gets SIGQUIT first (Mono prints every thread's stack), then is killed.
+  timeout -s QUIT -k 30 900 mono "$runner" "$dll" -parallel none 2>&1 | tee "$out"
   line=$(grep -E "Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+" "$out" | tail -1)
   if [ -z "$line" ]; then failed=$((failed+1)); rc=1; continue; fi
   t=$(sed -E 's/.*Total: ([0-9]+).*/\1/' <<<"$line"); e=$(sed -E 's/.*Errors: ([0-9]+).*/\1/' <<<"$line")

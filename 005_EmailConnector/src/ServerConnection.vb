@@ -151,6 +151,9 @@ Public Class ServerConnection
     End Sub
 
     Public Sub StopThread()
+        ' A stopped connection must not be reconnected by its own timers.
+        _WatchdogTimer.Stop()
+        _timServerReconnect.Stop()
         _Server.KillThreads()
         _KillMainThread = True
         _Server.Dispose()
