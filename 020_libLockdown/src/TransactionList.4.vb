@@ -697,7 +697,7 @@ Partial Public Class TransactionList
                     .DBSelectQuery(ClearRecords, _ds, Adapter)
 
                 Case Else
-                    If Not DBFindSingle(ClearRecords, Type, Value1, Adapter) Then Throw New Exception("Unhandled Multiple Parameter Database Query")
+                    If Not DBFindSingle(ClearRecords, Type, Value1, Adapter) AndAlso Not DBFindBanking(ClearRecords, Type, Value1, Value2, Value3, Value4, Adapter) AndAlso Not DBFindResidents(ClearRecords, Type, Value1, Value2, Value3, Value4, Adapter) AndAlso Not DBFindCommissary(ClearRecords, Type, Value1, Value2, Value3, Value4, Adapter) Then Throw New Exception("Unhandled Multiple Parameter Database Query")
             End Select
         End With
 
