@@ -299,10 +299,12 @@ Namespace Global.Infragistics.Win.UltraWinExplorerBar
                         Dim link As New LinkLabel With {.Text = it.Text, .Location = New Point(x + 12, y), .AutoSize = False, .Size = New Size(w - 12, 18),
                             .Tag = it, .LinkBehavior = LinkBehavior.HoverUnderline, .Anchor = AnchorStyles.Left Or AnchorStyles.Top Or AnchorStyles.Right}
                         Dim img As Image = it.Settings.AppearancesSmall.Appearance.GetImage(Nothing)
+                        ' The icon stands beside the link: Mono's LinkLabel draws its text under
+                        ' its image from the left edge, whatever the padding.
                         If img IsNot Nothing Then
-                            link.Image = New Bitmap(img, New Size(16, 16))
-                            link.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-                            link.Padding = New Padding(18, 0, 0, 0)
+                            Controls.Add(New PictureBox With {.Image = New Bitmap(img, New Size(16, 16)), .Location = New Point(x + 12, y + 1), .Size = New Size(16, 16)})
+                            link.Left += 18
+                            link.Width -= 18
                         End If
                         If Not String.IsNullOrEmpty(it.ToolTipText) Then
                             Dim tip As New ToolTip()
