@@ -2,6 +2,7 @@ Imports System.Runtime.InteropServices
 Imports System.Threading
 Imports libLockdown
 Imports libLockdown.Globals
+Imports libLockdown.User
 
 ''' <summary>
 ''' Form1's start (the screen frame, the fade window, closing the splash) and the members its
@@ -36,6 +37,65 @@ Partial Public Class Form1
         UltraStatusBar1.Panels("InterfaceError").Visible = False
         UltraStatusBar1.Panels("LOFTSMessage").Visible = False
         ShowPrintingToggle()
+        ShowAllowedTools()
+    End Sub
+
+    ''' <summary>
+    ''' The right (as the user security dialog saves it) that each menu tool, explorer-bar group
+    ''' and item needs, by key; the administrator tools need the administrator right, as F11 and
+    ''' F12 do. Tools and items not named here are offered to every user.
+    ''' </summary>
+    Private Shared ReadOnly ToolRights As New Dictionary(Of String, UserAccessFlag) From {
+        {"Password", UserAccessFlag.ChangeOwnPassword}, {"Options", UserAccessFlag.IsAdmin}, {"DatabaseOptions", UserAccessFlag.IsAdmin},
+        {"Users", UserAccessFlag.IsAdmin}, {"UserReports", UserAccessFlag.ViewUserAccessReports}, {"Import", UserAccessFlag.ImportExport},
+        {"Import Price List", UserAccessFlag.PriceListImport},
+        {"Resident Accounts", UserAccessFlag.ViewResidents}, {"EditInmate", UserAccessFlag.ViewResidents}, {"Residents", UserAccessFlag.ViewResidents},
+        {"PropertyMenu", UserAccessFlag.ResidentProperty}, {"Property Kits", UserAccessFlag.ManagePropertyKits}, {"Restrictions", UserAccessFlag.Restrictions},
+        {"Per Diem", UserAccessFlag.PerDiemManagement}, {"Work Release", UserAccessFlag.WorkRelease}, {"EditWRDeductions", UserAccessFlag.EditWRDeductionRules},
+        {"Resident Jobs", UserAccessFlag.PayrollJobEdit}, {"Worker Pay", UserAccessFlag.PayrollPay},
+        {"ResidentReports", UserAccessFlag.ResidentReports}, {"Resident Reports", UserAccessFlag.ResidentReports},
+        {"Electronic Monitoring Reports", UserAccessFlag.ViewElectronicMonitoring}, {"PreBooking", UserAccessFlag.PreBooking},
+        {"Receive Money", UserAccessFlag.ReceiveMoney}, {"Billing", UserAccessFlag.Billing}, {"Write Checks", UserAccessFlag.Checks},
+        {"Fix Mistakes", UserAccessFlag.FixMyTrans}, {"Debt Write-off", UserAccessFlag.DebtWriteOffs},
+        {"Abandoned Account Forfeitures", UserAccessFlag.AbandonedAccountForfeitures}, {"Debt Collection", UserAccessFlag.CollectionAgencyDebtTransfer},
+        {"Collection Agency Batch Export", UserAccessFlag.CollectionAgencyDebtTransfer}, {"Mass Credit", UserAccessFlag.MassCommissaryCredit},
+        {"Bonds", UserAccessFlag.BondView}, {"Bond Funds", UserAccessFlag.BondAgencyEdit}, {"Bond Sweep", UserAccessFlag.BondPayments},
+        {"Edit Tags", UserAccessFlag.TagEditing}, {"Tag Transactions", UserAccessFlag.TagTransactions},
+        {"Make Deposit", UserAccessFlag.Deposit}, {"Checkbook", UserAccessFlag.CheckbookViewing}, {"Settlement", UserAccessFlag.Settlements},
+        {"Receive Settlement", UserAccessFlag.Settlements}, {"Settlement History", UserAccessFlag.Settlements},
+        {"DebitCards", UserAccessFlag.DebitCards}, {"WR Load", UserAccessFlag.WRDebitCards},
+        {"Edit Funds", UserAccessFlag.SiteFundEdit}, {"Sweep", UserAccessFlag.FundSweep}, {"Sweep History", UserAccessFlag.FundSweep},
+        {"Fund Reports", UserAccessFlag.FinancialReports}, {"Audit", UserAccessFlag.FinancialReports}, {"PRITANIX Reports", UserAccessFlag.FinancialReports},
+        {"Edit Orders", UserAccessFlag.OnsiteOrderEntry}, {"Credit Orders", UserAccessFlag.OnsiteCreditEntry}, {"Invoice Reports", UserAccessFlag.OrderReports},
+        {"Inventory", UserAccessFlag.Inventory}, {"Products", UserAccessFlag.ProductEditing},
+        {"PurchaseOrder", UserAccessFlag.PurchaseOrders}, {"INVPurchase", UserAccessFlag.PurchaseOrders},
+        {"PurchaseOrderReceive", UserAccessFlag.PurchaseOrders}, {"INVReceive", UserAccessFlag.PurchaseOrders},
+        {"InventoryAdjust", UserAccessFlag.InventoryAdjustments}, {"Reorder Points", UserAccessFlag.InventoryReorderPoints},
+        {"InventoryReports", UserAccessFlag.InventoryReports}, {"InventoryTransReports", UserAccessFlag.InvTransactionReports},
+        {"INVSalesReports", UserAccessFlag.InvSalesReports}, {"Verify Orders", UserAccessFlag.VerifyOrders}, {"Verify Orders-Officer", UserAccessFlag.VerifyOrders},
+        {"Picker Tracking", UserAccessFlag.PickerTracking}, {"EditVendLocations", UserAccessFlag.EditVendingLocations},
+        {"Customers", UserAccessFlag.CustomerSiteEditing}, {"INVSites", UserAccessFlag.CustomerSiteEditing},
+        {"CustomerOrders", UserAccessFlag.CustomerOrders}, {"INVSiteOrders", UserAccessFlag.CustomerOrders},
+        {"Customer Prices", UserAccessFlag.CustomerPrices}, {"INVSitePrices", UserAccessFlag.CustomerPrices},
+        {"CustomerOrderReports", UserAccessFlag.CustomerInvoiceReports}, {"INVSiteReports", UserAccessFlag.CustomerInvoiceReports},
+        {"Vendors", UserAccessFlag.InventoryVendors}, {"EditVisitors", UserAccessFlag.ViewVisitors},
+        {"VisitationReports", UserAccessFlag.ViewVisitorReports}, {"InmateVisitReports", UserAccessFlag.ViewVisitReports},
+        {"HelpMenu", UserAccessFlag.EnableHelpMenu}}
+
+    ''' <summary>
+    ''' Hides the menu tools and explorer-bar groups and items whose right the logged-in user lacks.
+    ''' </summary>
+    Private Sub ShowAllowedTools()
+        For Each Right As KeyValuePair(Of String, UserAccessFlag) In ToolRights
+            If GlobalSettings.CurrentUser.IsAllowed(Right.Value) Then Continue For
+            If UltraToolbarsManager1.Tools.Exists(Right.Key) Then UltraToolbarsManager1.Tools(Right.Key).SharedProps.Visible = False
+            For Each Group As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup In UltraExplorerBar1.Groups
+                If Group.Key = Right.Key Then Group.Visible = False
+                For Each Item As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem In Group.Items
+                    If Item.Key = Right.Key Then Item.Visible = False
+                Next
+            Next
+        Next
     End Sub
 
     ''' <summary>

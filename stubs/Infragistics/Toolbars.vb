@@ -67,6 +67,12 @@ Namespace Global.Infragistics.Win.UltraWinToolbars
                 Return _shared
             End Get
         End Property
+        ''' <summary>The props all instances of this key share: the root tool's.</summary>
+        Public ReadOnly Property SharedProps As SharedProps
+            Get
+                Return Root.SharedPropsInternal
+            End Get
+        End Property
         Public ReadOnly Property InstanceProps As New InstanceProps
         Friend Sub Changed()
             Manager?.Rebuild()

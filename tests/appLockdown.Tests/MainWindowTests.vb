@@ -48,4 +48,41 @@ Public Class MainWindowTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A clerk given only Bond Viewing in the security dialog is offered the bond menu, but not the
+    ''' resident accounts (an explorer item), Receive Money (a tool) or the options (an
+    ''' administrator tool); the administrator is offered all of them.
+    ''' </summary>
+    <Fact>
+    Public Sub AUsersRightsLimitWhatTheMainWindowOffers()
+        Dim Administrator As User = Globals.GlobalSettings.CurrentUser
+        Dim Limited As New User
+        Limited.UserName = "BONDCLERK"
+        Limited.SetSecurity(User.UserAccessFlag.BondView, True)
+        Dim Offered = Function(Clerk As User) As Boolean()
+                          Globals.GlobalSettings.CurrentUser = Clerk
+                          Using MainForm As New Form1
+                              MainForm.Show()
+                              Application.DoEvents()
+                              Dim Menu As MenuStrip = Find(Of Control)(MainForm, "_Form1_Toolbars_Dock_Area_Top").Controls.OfType(Of MenuStrip).Single()
+                              Dim Texts As New List(Of String)
+                              Dim Walk As Action(Of ToolStripItemCollection) = Sub(Items)
+                                                                                   For Each i As ToolStripItem In Items
+                                                                                       Texts.Add(i.Text)
+                                                                                       If TypeOf i Is ToolStripMenuItem Then Walk(DirectCast(i, ToolStripMenuItem).DropDownItems)
+                                                                                   Next
+                                                                               End Sub
+                              Walk(Menu.Items)
+                              Return {Find(Of UltraExplorerBar)(MainForm, "UltraExplorerBar1").Groups("Residents").Items("EditInmate").Visible,
+                                      Texts.Contains("Receive Money"), Texts.Contains("Options"), Texts.Contains("Bonds")}
+                          End Using
+                      End Function
+        Try
+            Assert.Equal({False, False, False, True}, Offered(Limited))
+            Assert.Equal({True, True, True, True}, Offered(Administrator))
+        Finally
+            Globals.GlobalSettings.CurrentUser = Administrator
+        End Try
+    End Sub
+
 End Class
