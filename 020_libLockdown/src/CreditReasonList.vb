@@ -142,6 +142,14 @@ Inherits TableCollectionBase(Of CreditReason)
             Case DBFindEnum.FindMassCreditReasonsByAvailabilityID
                 Return DBFind(ClearRecords, DBFindEnum.LocalActiveMassCreditReasons, True)
 
+            ' Active local reasons of the credit kind Value (a CreditTypes member).
+            Case DBFindEnum.FindByCreditReasonsTypeID
+                Select Case CType(Value, CreditReason.CreditTypes)
+                    Case CreditReason.CreditTypes.MassCredit : Return DBFind(ClearRecords, DBFindEnum.LocalActiveMassCreditReasons, True)
+                    Case CreditReason.CreditTypes.IXVELIOCredit : Return DBFind(ClearRecords, DBFindEnum.LocalActiveIXVELIOCreditReasons, True)
+                    Case Else : Return DBFind(ClearRecords, DBFindEnum.LocalActiveNormalCreditReasons, True)
+                End Select
+
             Case DBFindEnum.LocalActiveMassCreditReasons
                 db.AddSelectGroup(1, 0, LogicalOperationEnum.AndOperation)
                 db.AddSelectParameter("IsActive", Value, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)

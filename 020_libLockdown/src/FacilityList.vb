@@ -101,6 +101,11 @@ Public Class FacilityList
             Case DBFindEnum.ByFacilityCode
                 db.AddSelectParameter("FacilityCode", Value, ParamTestEnum.Equal)
                 db.DBSelectQuery(True, _ds, da)
+            Case DBFindEnum.FilterOutAlvoZaKiosk
+                ' The active facilities; the update service skips those without a credit card
+                ' site code of their own, which the kiosk service does not know.
+                db.AddSelectParameter("Name", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Ascending)
+                db.DBSelectQuery(True, _ds, da, "IsActive", "1", ParamTestEnum.Equal)
         End Select
     End Function
 

@@ -1027,6 +1027,22 @@ Partial Public Class FinancialEntityList
                 myDB.AddSelectParameter("PhoneOrderID", Value1.ToString, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 1)
                 myDB.AddSelectParameter("SSNString", Value1.ToString, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 1)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
+
+            Case DBFindEnum.ExternalFunds
+                'the entities holding a resident payables account under the fund's ledger reference Value1.
+                myDB.AddSelectParameter(" EntityID IN (SELECT EntityID FROM Accounts WHERE AccountNumber = " & CInt(AccountList.AccountType.LIAB_RESIDENT_PAYABLES) & " AND SubAccountKey = " & CLng(Value1) & ")", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
+
+            Case DBFindEnum.FindDisplayable
+                'the funds kept out of the lists (the debit agencies SiteFunds leaves out); the uncleared checks drop theirs.
+                myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.SiteFund, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.FundSubGroups.DebitAgency, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
+
+            Case DBFindEnum.dbfRestrictionAndFeature
+                'the customers (sale entities) the active restrictions post their orders to.
+                myDB.AddSelectParameter(" EntityID IN (SELECT CustomerSiteID FROM Restrictions WHERE IsActive = 1 AND CustomerSiteID > 0)", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.DBSelectQuery(ClearRecords, _ds, myAdapter)
         End Select
 
     End Function

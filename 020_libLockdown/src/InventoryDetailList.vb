@@ -705,6 +705,14 @@ Public Class InventoryDetailList
                 db.AddSelectParameter("CreditReference", Value1, SearchParameter.ParamTestEnum.Equal)
                 db.AddSelectParameter("CustomerSiteID", Value2, SearchParameter.ParamTestEnum.Equal)
                 db.DBSelectQuery(ClearRecords, _ds, da)
+            ' The credit lines at the customer site Value2 that credit the invoice Value1 (their
+            ' CreditReference names it), by product and price.
+            Case DBFindEnum.ByClosureParentProductPrice
+                db.AddSelectParameter("CreditReference", CStr(Value1), SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("CustomerSiteID", Value2, SearchParameter.ParamTestEnum.Equal)
+                db.AddSelectParameter("ProductID", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                db.AddSelectParameter("ResidentPrice", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                db.DBSelectQuery(ClearRecords, _ds, da)
 
             Case Else
                 DBFind(ClearRecords, Type, Value1)
@@ -944,6 +952,11 @@ Public Class InventoryDetailList
                 db.AddSelectParameter("InventoryDetails.Type", Value, SearchParameter.ParamTestEnum.Equal)
                 db.AddJoinParameter("InventoryDetails.TransactionID", "Transactions.TransactionID")
                 db.AddSelectParameter("Transactions.IsVoided", 0, SearchParameter.ParamTestEnum.Equal)
+                db.DBSelectQuery(ClearRecords, _ds, da)
+            ' The credited lines (those carrying a CreditReference) of the transactions in the ID list Value.
+            Case DBFindEnum.FindByCreditTransactionIDs
+                db.AddSelectParameter("TransactionID", Value, SearchParameter.ParamTestEnum.InList)
+                db.AddSelectParameter("CreditReference", "", SearchParameter.ParamTestEnum.NotEqual)
                 db.DBSelectQuery(ClearRecords, _ds, da)
         End Select
 

@@ -1088,6 +1088,11 @@ Public Class InvoiceDetailList
 
                 'do the select query
                 db.DBSelectQuery(ClearRecords, _ds, dataadapter, "SaleEntityID", Value)
+            Case DBFindEnum.RestrictionExists
+                'the lines of every invoice of the customer site Value (the order list totals each invoice from them)
+                db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.NotNull, SearchParameter.OrderCriteriaEnum.Ascending)
+                db.AddSelectParameter(" InvoiceID IN (SELECT InvoiceID FROM Invoices WHERE CustomerSiteID = " & CLng(Value) & ")", 0, SearchParameter.ParamTestEnum.Passthrough)
+                db.DBSelectQuery(ClearRecords, _ds, dataadapter)
             Case DBFindEnum.OrderEntityPendingCredits
                 'setup select parameters
                 db.AddSelectParameter("ProductOrderCode", 0, SearchParameter.ParamTestEnum.NotNull, SearchParameter.OrderCriteriaEnum.Ascending)

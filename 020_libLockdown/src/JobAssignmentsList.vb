@@ -296,7 +296,8 @@ Public Class JobAssignmentsList
                 db.AddSelectParameter("IsDeleted", 0, clDatabase.SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                 db.DBSelectQuery(ClearRecords, _ds, adapter, "JobAssignmentID", "0", clDatabase.SearchParameter.ParamTestEnum.GreaterThan)
 
-            Case DBFindEnum.AllActiveByFacilityID
+            ' The recurring assignments are the facility's standing ones: active and not deleted.
+            Case DBFindEnum.AllActiveByFacilityID, DBFindEnum.dbfind_RecurringByFacilityID
                 db.AddSelectParameter("FacilityID", FacilityID, clDatabase.SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                 db.AddSelectParameter("IsDeleted", 0, clDatabase.SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                 db.AddSelectParameter("IsActive", 1, clDatabase.SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)

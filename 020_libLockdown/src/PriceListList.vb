@@ -70,6 +70,11 @@ Public Class PriceListList
                     .DBSelectQuery(ClearRecords, _ds, adapter, "Name", Value, SearchParameter.ParamTestEnum.Equal)
                 Case DBFindEnum.ByIDList
                     .DBSelectQuery(ClearRecords, _ds, adapter, "PriceListID", Value, SearchParameter.ParamTestEnum.InList)
+                Case DBFindEnum.ByID_OrderBy_Description
+                    ' The price lists of the customers in the entity ID list Value, by name.
+                    .AddSelectParameter(" PriceListID IN (SELECT PriceListID FROM CustomerDetails WHERE EntityID IN " & Value & ")", 0, SearchParameter.ParamTestEnum.Passthrough)
+                    .AddSelectParameter("Name", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending)
+                    .DBSelectQuery(ClearRecords, _ds, adapter)
             End Select
         End With
         Return Nothing

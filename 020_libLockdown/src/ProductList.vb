@@ -84,6 +84,15 @@ Public Class ProductList
                     .AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                     .AddSelectParameter("ProductID", ids, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None, False, 0)
                     .DBSelectQuery(ClearRecords, _ds, adapter)
+                Case DBFindEnum.FindByFundID
+                    ' The products whose inventory entry is assigned to the (onsite commissary) fund Value.
+                    .AddSelectParameter(" ProductID IN (SELECT InventoryProducts.ProductID FROM InventoryProducts, InventoryProductFundAssignments WHERE InventoryProducts.InventoryProductID = InventoryProductFundAssignments.InventoryProductID AND InventoryProductFundAssignments.FundID = " & CLng(Value) & ")", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .DBSelectQuery(ClearRecords, _ds, adapter)
+                Case DBFindEnum.dbfAllActiveNotManagerItem
+                    ' The active products counted one by one, not the kits (bulk kits are added by dbfAllActiveBulk).
+                    .AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .AddSelectParameter("IsKit", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                    .DBSelectQuery(ClearRecords, _ds, adapter)
                 Case DBFindEnum.eProductIsBulk, DBFindEnum.dbfAllActiveBulk
                     ' A bulk product is a kit made of exactly one part line.
                     If Type = DBFindEnum.dbfAllActiveBulk Then .AddSelectParameter("IsActive", 1, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)

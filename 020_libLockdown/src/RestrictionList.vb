@@ -92,6 +92,12 @@ Public Class RestrictionList
                 DB.DBSelectQuery(ClearRecords, _ds, DBAdapter, "RestrictionID", "0", SearchParameter.ParamTestEnum.GreaterThan)
             Case DBFindEnum.AllActive
                 DB.DBSelectQuery(ClearRecords, _ds, DBAdapter, "IsActive", "1")
+            Case DBFindEnum.DBFindNonCrimAndWorkRelease
+                ' The work release debit card billing may use any active restriction (no column
+                ' marks the non-criminal or work release ones), by name.
+                DB.AddSelectParameter("IsActive", "1")
+                DB.AddSelectParameter("Name", 0, clDatabase.SearchParameter.ParamTestEnum.NoTest, Order:=SearchParameter.OrderCriteriaEnum.Ascending)
+                DB.DBSelectQuery(ClearRecords, _ds, DBAdapter)
             Case DBFindEnum.AllActiveForFacility
                 DB.AddSelectParameter("IsActive", "1")
                 DB.AddSelectParameter("FacilityID", Value)

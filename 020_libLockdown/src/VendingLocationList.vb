@@ -79,11 +79,12 @@ Public Class VendingLocationList
             Case DBFindEnum.AllActive
                 MyDatabase.AddSelectParameter("IsActive", True, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
                 MyDatabase.AddSelectParameter("LocationName", Nothing, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
-            Case DBFindEnum.AllActiveOffsite
+            ' A warehouse serves the offsite locations; at a facility the driver fills its onsite ones.
+            Case DBFindEnum.AllActiveOffsite, DBFindEnum.ShowWarehouseLocations
                 MyDatabase.AddSelectParameter("IsActive", True, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
                 MyDatabase.AddSelectParameter("IsOnsite", False, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
                 MyDatabase.AddSelectParameter("LocationName", Nothing, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
-            Case DBFindEnum.AllActiveOnsite
+            Case DBFindEnum.AllActiveOnsite, DBFindEnum.ShowDriverLocations
                 MyDatabase.AddSelectParameter("IsActive", True, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
                 MyDatabase.AddSelectParameter("IsOnsite", True, clDatabase.SearchParameter.ParamTestEnum.Equal, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)
                 MyDatabase.AddSelectParameter("LocationName", Nothing, clDatabase.SearchParameter.ParamTestEnum.NoTest, clDatabase.SearchParameter.OrderCriteriaEnum.Ascending)

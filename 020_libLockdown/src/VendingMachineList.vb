@@ -111,6 +111,11 @@ Public Class VendingMachineList
                 db.AddSelectParameter("MachineName", "", SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, 0L)
             Case DBFindEnum.All
                 db.AddSelectParameter("MachineName", "", SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, 0L)
+            Case DBFindEnum.dbfTerminalSerialNum
+                ' The active machine of the vending terminal of serial number Value: a machine is
+                ' set up under its terminal's serial number as its name.
+                db.AddSelectParameter("MachineName", CStr(Value), SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0L)
+                db.AddSelectParameter("IsActive", True, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0L)
             ' Any member added to DBFindEnum needs a case here, or the call throws
             ' NotImplementedException.
             Case Else

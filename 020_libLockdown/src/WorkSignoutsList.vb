@@ -105,8 +105,9 @@ Public Class WorkSignoutsList
             Case DBFindEnum.ByBillTransactionID
                 database.AddSelectParameter("BillTransactionID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 database.DBSelectQuery(ClearRecords, _ds, adapter)
-            Case DBFindEnum.All
-                ' WorkSignoutID greater than 0 matches every stored row.
+            Case DBFindEnum.All, DBFindEnum.dbfindByDateRange
+                ' WorkSignoutID greater than 0 matches every stored row (of the DateOut range the
+                ' longer overloads stage, for dbfindByDateRange).
                 database.DBSelectQuery(ClearRecords, _ds, adapter, "WorkSignoutID", "0", clDatabase.SearchParameter.ParamTestEnum.GreaterThan)
         End Select
 

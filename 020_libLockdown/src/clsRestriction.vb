@@ -206,6 +206,10 @@ Public Class RestrictionFundList
             Case DBFindEnum.ByRestrictionIDList
                 ' Value holds a set of RestrictionIDs for the IN test, not a single ID.
                 db.DBSelectQuery(ClearRecords, _ds, da, "RestrictionID", Value, SearchParameter.ParamTestEnum.InList)
+            Case DBFindEnum.FundGroupID
+                ' The restrictions' entries for the funds of the fund group Value.
+                db.AddSelectParameter(" FundID IN (SELECT EntityID FROM Entities WHERE FundGroupID = " & CLng(Value) & ")", 0, SearchParameter.ParamTestEnum.Passthrough)
+                db.DBSelectQuery(ClearRecords, _ds, da)
         End Select
 
     End Function
