@@ -216,8 +216,8 @@ Partial Public Class TransactionList
                 db.DBSelectQuery(ClearRecords, _ds, Adapter)
                 Return True
 
-            Case DBFindEnum.AllChecks, DBFindEnum.MoneyCounts, DBFindEnum.CustomerInvoicesAllPosted, DBFindEnum.AllTransactions, DBFindEnum.TransactionsByTypeEntityDate, DBFindEnum.ByBondPaymentDate, DBFindEnum.FindByBothDatesAndSecEntityID,
-                 DBFindEnum.AllCashDisbursements, DBFindEnum.AllDeposits, DBFindEnum.AllMoneyReceipts, DBFindEnum.BillPaymentsALL, DBFindEnum.InvoiceNumber_or_DateRange_or_MinAge,
+            Case DBFindEnum.AllChecks, DBFindEnum.MoneyCounts, DBFindEnum.CustomerInvoicesAllPosted, DBFindEnum.AllTransactions, DBFindEnum.TransactionsByTypeEntityDate, DBFindEnum.ByBondPaymentDate, DBFindEnum.FindByBothDatesAndSecEntityID, DBFindEnum.InvoiceNumber_or_DateRange_or_MinAge,
+                 DBFindEnum.AllCashDisbursements, DBFindEnum.AllDeposits, DBFindEnum.AllMoneyReceipts, DBFindEnum.BillPaymentsALL,
                  DBFindEnum.AddsAll, DBFindEnum.AllDepositsAndACHDeposits, DBFindEnum.AllChecksAndDeposits, DBFindEnum.AllACHs, DBFindEnum.VoidedChecks,
                  DBFindEnum.BillWriteOffsActive, DBFindEnum.BillWriteOffsActiveByFundID, DBFindEnum.InvoiceTransactionsAll, DBFindEnum.AllTransactionsNoSkippedIDs, DBFindEnum.FundChecks
                 ' Searches over a period: the date bounds (and user, if any) are staged by the

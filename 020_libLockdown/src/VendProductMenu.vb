@@ -110,7 +110,11 @@ Public Class VendProductMenu
     ''' The menu row of the product, or Nothing.
     ''' </summary>
     Public Overrides Function Find(ByVal FindType As System.Enum, ByVal val As Object) As DataRow
-        Dim column As String = If(CType(FindType, FindEnum) = FindEnum.dbProductCode, "ProductCode", "ProductID")
+        Dim column As String = "ProductID"
+        Select Case CType(FindType, FindEnum)
+            Case FindEnum.dbProductCode : column = "ProductCode"
+            Case FindEnum.dbProductID : column = "ProductID"
+        End Select
         For Each row As DataRow In DataSet.Tables(_tableName).Rows
             If CStr(row(column)) = CStr(val) Then Return row
         Next
