@@ -477,7 +477,7 @@ Public Class ucFundSweep
                             End If
 
                             trnFund = New TransactionList
-                            trnFund.DBFind(True, TransactionList.DBFindEnum.TransactionsByGUIDList, _TransactionsForFund(fefund.EntityID))
+                            trnFund.DBFind(True, TransactionList.DBFindEnum.TransactionIDInList, _TransactionsForFund(fefund.EntityID))
                             dctFunds.Add(fefund.EntityID, trnFund)
                         Next
 

@@ -88,7 +88,7 @@ Partial Public Class ucVoidTransaction
                 If CBool(gridTransactions.Selected.Rows(0).Cells("IsVoided").Value) Then
                     Dim tlvoid As New TransactionList
                     Dim tvoid As New Transaction
-                    ' Void records are those whose CheckRemitTransID points at this transaction;
+                    ' Void records are the voids of this transaction (its OrigTransactionID);
                     ' records with empty comments are skipped.
                     tlvoid.DBFind(True, TransactionList.DBFindEnum.CheckRemitTransID, gridTransactions.Selected.Rows(0).Cells("TransactionID").Value)
                     If Not tlvoid Is Nothing AndAlso tlvoid.Count > 0 Then
