@@ -95,6 +95,14 @@ Public Class ucCheckReconcile
         Else
             _Reconcile.DBUpdate()
         End If
+        ' The statement's interest and charges are entered on the bank account's interest fund;
+        ' a reopened statement whose amounts changed replaces them.
+        Dim Bank As BankAccount = Globals.GlobalSettings.BankAccountsAll.Find(BankAccountList.FindEnum.ByID, _BankAccountID)
+        Dim InterestFund As FinancialEntity = If(Bank Is Nothing, Nothing, Globals.GlobalSettings.SiteFunds.Find(Bank.InterestFundID))
+        If InterestFund IsNot Nothing Then
+            InterestFund.BankInterest(Globals.GlobalSettings.Database, _Reconcile.AmountAdditions, _Reconcile.AdditionComment, _Reconcile)
+            InterestFund.BankDeduction(Globals.GlobalSettings.Database, _Reconcile.AmountDeductions, _Reconcile.DeductionComment, _Reconcile)
+        End If
 
         RaiseEvent StartReconcile(_Reconcile)
         DirectCast(ParentForm, Form1).DisplayStack.CloseScreen(Me, False)

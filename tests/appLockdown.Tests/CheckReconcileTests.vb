@@ -57,4 +57,28 @@ Public Class CheckReconcileTests
         End Try
     End Sub
 
+    ''' <summary>The statement's interest is entered on the interest fund; reopened with another amount, it is replaced.</summary>
+    <Fact>
+    Public Sub AStatementsInterestIsEnteredOnTheInterestFundOnce()
+        OpenSite.Bank.InterestFundID = CInt(Globals.GlobalSettings.SiteFunds.Item(0).EntityID)
+        OpenSite.Bank.DBUpdate()
+        Globals.GlobalSettings.LoadBankAccounts()
+        Dim Window As New ScreenEntries
+        Try
+            For Each Interest As String In {"5.00", "7.00"}
+                Dim Register As ucCheckRegister = DirectCast(Window.MainForm.DisplayStack.ShowScreen(DisplayStack.DisplayScreenEnum.CheckRegister, True), ucCheckRegister)
+                Window.Watch(Sub() Field(Of Button)(Register, "cmdReconcile").PerformClick())
+                Dim Statement As ucCheckReconcile = Field(Of ucCheckReconcile)(Register, "_ReconcileScreen")
+                Field(Of Control)(Statement, "txtStartBalance").Text = "0.00"
+                Field(Of Control)(Statement, "txtEndBalance").Text = "0.00"
+                Field(Of Control)(Statement, "txtAdditions").Text = Interest
+                Window.Watch(Sub() Field(Of Button)(Statement, "cmdStart").PerformClick())
+                Window.MainForm.DisplayStack.CloseScreen()
+            Next
+            Assert.Equal(700L, CLng(Globals.GlobalSettings.Database.SQLScalar("SELECT SUM(WriteAmount) FROM Transactions WHERE TransactionType = 6000 AND IsVoided = 0 AND ReconcileID > 0")))
+        Finally
+            Window.Close()
+        End Try
+    End Sub
+
 End Class
