@@ -821,8 +821,8 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             If v Is Nothing Then Return
             v.HeaderText = Header.Caption
             v.Visible = Not _hidden
-            If _width > 0 Then v.Width = _width
-            If MinWidth > 0 Then v.MinimumWidth = Math.Min(MinWidth, 65535)
+            If MinWidth > 0 Then v.MinimumWidth = Math.Max(2, Math.Min(MinWidth, 65535))
+            If _width > 0 Then v.Width = Math.Max(_width, v.MinimumWidth)
             Dim grid As UltraGrid = TryCast(v.DataGridView, UltraGrid)
             v.ReadOnly = (_activation <> Activation.AllowEdit) OrElse (grid IsNot Nothing AndAlso grid.DisplayLayout.Override.AllowUpdate = DefaultableBoolean.False AndAlso _style <> ColumnStyle.Button)
             If _format IsNot Nothing Then v.DefaultCellStyle.Format = _format

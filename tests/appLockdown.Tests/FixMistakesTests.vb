@@ -48,7 +48,7 @@ Public Class FixMistakesTests
     End Sub
 
     ''' <summary>Presses a message box's Yes button.</summary>
-    Private Shared Function AnswerYes(ByVal f As Form) As Boolean
+    Friend Shared Function AnswerYes(ByVal f As Form) As Boolean
         If f.GetType.Name <> "MessageBoxForm" Then Return False
         Dim Yes As Button = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
         If Yes Is Nothing Then Return False
