@@ -623,8 +623,6 @@ Partial Public Class Transaction
         UnEmpCheck2 = 58400
         Adjust = 58500
         tfr_Spending_Main = 58600
-        Void = 58900
-        Write = 59000
         WorkReleasePresentationReversal = 59100
         WorkReleasePresentationVoid = 59200
         BankTransfer = 59300

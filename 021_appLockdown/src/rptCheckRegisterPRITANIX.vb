@@ -910,7 +910,7 @@ Public Class rptCheckRegisterPRITANIX
 
             ' Voids subtract from both totals. For example, a write of 5000 and a void of 2000 on
             ' the same day give a daily subtotal of 3000.
-            If _Transaction.Type <> libLockdown.Transaction.TransactionType.Void Then
+            If _Transaction.Type <> libLockdown.Transaction.TransactionType.CheckVoid Then
                 lblAmount.Text = _Transaction.DisplayWriteAmount
                 _DailySubTotal += _Transaction.WriteAmount
                 _GrandTotal += _Transaction.WriteAmount
@@ -935,7 +935,7 @@ Public Class rptCheckRegisterPRITANIX
                 & "Fund/" & _Transaction.TransactionID & "/" & ""
 
             End If
-            If _Transaction.Type = libLockdown.Transaction.TransactionType.Write Then
+            If _Transaction.Type = libLockdown.Transaction.TransactionType.Check Then
                 If _Transaction.IsVoided = True Then
                     lblVoided.Text = "Y"
                 Else
@@ -943,7 +943,7 @@ Public Class rptCheckRegisterPRITANIX
                 End If
                 lblIssueDate.Text = _Transaction.DatePosted.ToShortDateString
             Else
-                ' Any non-Write transaction is printed as a void. Its check number and issue date
+                ' Any transaction but a check is printed as a void. Its check number and issue date
                 ' come from the original write found through OrigTransactionID, and tl.Item(0)
                 ' expects that lookup to return a row.
                 lblVoided.Text = "Y"
