@@ -93,6 +93,21 @@ Public Class PRITANIXTransactionList
             Case DBFindEnum.ByPrimaryEntityID
                 SQL.AddSelectParameter("PrimaryEntityID", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                 SQL.DBSelectQuery(ClearRecords, _ds, da)
+            Case DBFindEnum.AccountMatch
+                ' Value is a LIKE pattern matched against either account.
+                SQL.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                SQL.AddSelectParameter("DebitAccount", Value, SearchParameter.ParamTestEnum.LikeString, SearchParameter.OrderCriteriaEnum.None, False, 1)
+                SQL.AddSelectParameter("CreditAccount", Value, SearchParameter.ParamTestEnum.LikeString, SearchParameter.OrderCriteriaEnum.None, False, 1)
+                SQL.AddSelectParameter("DatePosted", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                SQL.DBSelectQuery(ClearRecords, _ds, da)
+            Case DBFindEnum.ExcludeAccountMatchSingleEntry
+                ' The single entries (one account missing), which no account pattern matches.
+                SQL.AddSelectParameter(" DebitAccount IS NULL OR DebitAccount = '' OR CreditAccount IS NULL OR CreditAccount = ''", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None, False, 0)
+                SQL.DBSelectQuery(ClearRecords, _ds, da)
+            Case DBFindEnum.PRITANIXView
+                ' Every entry of the period; Value is unused.
+                SQL.AddSelectParameter("TransactionID", 0, SearchParameter.ParamTestEnum.NoTest, SearchParameter.OrderCriteriaEnum.Ascending, False, 0)
+                SQL.DBSelectQuery(ClearRecords, _ds, da)
         End Select
 
     End Function
