@@ -304,7 +304,7 @@ Public Class DisplayStack
             Case DisplayScreenEnum.InventoryAdjustments : Return New ucINVAdjustments
             Case DisplayScreenEnum.InventoryCustomerPeriodPrinting : Return New ucINVCustomerPeriodPrinting
             Case DisplayScreenEnum.InventoryLocations : Return New ucINVInventories
-            Case DisplayScreenEnum.InventoryPrinting : Throw New NotSupportedException("The screen ucINVPrinting is not available.")
+            Case DisplayScreenEnum.InventoryPrinting : Return New ucINVPrinting
             Case DisplayScreenEnum.InventoryReorderPoints : Return New ucINVReorderPoints
             Case DisplayScreenEnum.InventorySalesPrinting : Return New ucINVSalesPrinting
             Case DisplayScreenEnum.InventoryTransactionReports : Return New ucINVTransactionReports

@@ -314,4 +314,182 @@ Partial Module modReports
 #End Region
 
 
+#Region "Inventory reports"
+
+    ''' <summary>The inventory locations one location stands for in the reports that take a list.</summary>
+    Private Function LocationList(ByVal Location As FinancialEntity) As FinancialEntityList
+        Dim Locations As New FinancialEntityList
+        Locations.AddRow(Location.DataRow)
+        Return Locations
+    End Function
+
+    ''' <summary>Whether each product stocked at the location is active; the report reads the products itself.</summary>
+    Public Sub RunInventoryStatusReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Location As FinancialEntity)
+        Dim Report As New rptINVInventoryStatus
+        Report.Inventories = LocationList(Location)
+        ShowTitled(Destination, Report, "Inventory Status", DisplayInventoryListType(Location))
+    End Sub
+
+    ''' <summary>The active products that a price list marks out of stock.</summary>
+    Public Sub RunOutOfStockReport(ByVal Destination As modPrinting.ViewPrintEnum)
+        Dim Report As New rptINVOutOfStock
+        Report.Products = GetInventoryProductList(InventoryListType.ActiveProducts, InventorySortOrder.ByCode, Nothing)
+        ShowTitled(Destination, Report, "Out Of Stock Products", "As of " & Date.Today.ToShortDateString)
+    End Sub
+
+    ''' <summary>
+    ''' Each product's stock at the location at the start and end of the period, with what was
+    ''' received, adjusted and sold between: the detail lists are found as for the totals report,
+    ''' and the count adjustments of the period are its variance.
+    ''' </summary>
+    Public Sub RunInventoryAnalysisReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Location As FinancialEntity, ByVal dtStart As Date, ByVal dtEnd As Date)
+        Dim Report As New rptINVInventoryAnalysis With {.StartDate = dtStart, .EndDate = dtEnd}
+        Dim Details As InventoryDetailList() = {New InventoryDetailList, New InventoryDetailList, New InventoryDetailList, New InventoryDetailList, New InventoryDetailList, New InventoryDetailList, New InventoryDetailList}
+        Details(0).DBFind(True, InventoryDetailList.DBFindEnum.ByType, InventoryDetail.InventoryDetailType.InventoryReceipt, dtStart, dtEnd)
+        Details(1).DBFind(True, InventoryDetailList.DBFindEnum.ByType, InventoryDetail.InventoryDetailType.InventoryAdjustmentCount, dtStart, dtEnd)
+        Details(2).DBFindV2(True, InventoryDetailList.DBFindEnum.ByTypeAndTransactionAddTypeNoVoids, 3, dtStart, dtEnd, "(5,6)")
+        Details(3).DBFind(True, InventoryDetailList.DBFindEnum.ByType, InventoryDetail.InventoryDetailType.InventoryAdjustmenVendorReturn, dtStart, dtEnd)
+        Details(4).DBFindV2(True, InventoryDetailList.DBFindEnum.ByTypeAndTransactionAddTypeNoVoids, 3, dtStart, dtEnd, "(0,2,3,4)")
+        Details(5).DBFind(True, InventoryDetailList.DBFindEnum.ByType, InventoryDetail.InventoryDetailType.InventorySale, dtStart, dtEnd)
+        Details(6).DBFind(True, InventoryDetailList.DBFindEnum.ByType, InventoryDetail.InventoryDetailType.InventoryAdjustmentCount, dtStart, dtEnd)
+        Dim InventoryProducts As New InventoryProductList
+        InventoryProducts.DBFind(True, InventoryProductList.DBFindEnum.ByInventoryID, Location.InventoryID)
+        Report.InventoryLocations = LocationList(Location)
+        Report.Products = GetInventoryProductList(InventoryListType.AllNonKitProducts, InventorySortOrder.ByProductGroup, Report.InventoryLocations)
+        Report.InventoryProducts = InventoryProducts
+        Report.InventoryProductsReceived = Details(0)
+        Report.InventoryProductsAdjustedR = Details(1)
+        Report.InventoryProductsAdjustedReceived = Details(2)
+        Report.InventoryProductsVendorReturns = Details(3)
+        Report.InventoryProductsAdjustedC = Details(4)
+        Report.InventoryProductSales = Details(5)
+        Report.InventoryProductsVariance = Details(6)
+        ShowTitled(Destination, Report, "Inventory Analysis", DisplayInventoryListType(Location, InventoryListType.AllNonKitProducts) & " " & dtStart.ToShortDateString & " to " & dtEnd.ToShortDateString)
+    End Sub
+
+    ''' <summary>The products at the location with a reorder point, their stock on hand against it.</summary>
+    Public Sub RunInventoryReorderReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Location As FinancialEntity)
+        Dim Report As New rptINVInventoryReorder
+        Report.Products = GetInventoryProductList(InventoryListType.AllActiveNonKitProducts, InventorySortOrder.ByCode, Nothing)
+        Report.InventoryLocations = LocationList(Location)
+        ShowTitled(Destination, Report, "Inventory Reorder", DisplayInventoryListType(Location, InventoryListType.AllActiveNonKitProducts))
+    End Sub
+
+    ''' <summary>The stock location of each product at the location.</summary>
+    Public Sub RunStockLocationsReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Location As FinancialEntity)
+        Dim Report As New rptINVStockLocations
+        Report.Inventories = LocationList(Location)
+        Report.Products = GetInventoryProductList(InventoryListType.ActiveProducts, InventorySortOrder.ByCode, Nothing)
+        ShowTitled(Destination, Report, "Stock Locations", DisplayInventoryListType(Location, InventoryListType.ActiveProducts))
+    End Sub
+
+    ''' <summary>The bin location of each product at the location.</summary>
+    Public Sub RunBinLocationsReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Location As FinancialEntity)
+        Dim Report As New rptINVBinLocations
+        Report.Inventories = LocationList(Location)
+        Report.Products = GetInventoryProductList(InventoryListType.ActiveProducts, InventorySortOrder.ByCode, Nothing)
+        ShowTitled(Destination, Report, "Bin Locations", DisplayInventoryListType(Location, InventoryListType.ActiveProducts))
+    End Sub
+
+    ''' <summary>The active products by product group, as a list or as a count sheet.</summary>
+    Public Sub RunInventoryItemsReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal CountSheet As Boolean)
+        Dim Report As New rptINVInventoryItems With {.CountSheet = CountSheet}
+        Report.Products = GetInventoryProductList(InventoryListType.ActiveProducts, InventorySortOrder.ByProductGroup, Nothing)
+        ShowTitled(Destination, Report, If(CountSheet, "Inventory Count Sheet", "Inventory Items"), DisplayInventoryListType(, InventoryListType.ActiveProducts) & " by " & DisplayInventorySort(InventorySortOrder.ByProductGroup))
+    End Sub
+
+    ''' <summary>The active kits with the parts each holds.</summary>
+    Public Sub RunKitsReport(ByVal Destination As modPrinting.ViewPrintEnum)
+        Dim Report As New rptINVKits
+        Report.Products = GetInventoryProductList(InventoryListType.AllActiveKitProducts, InventorySortOrder.ByCode, Nothing)
+        ShowTitled(Destination, Report, "Kits", DisplayInventoryListType(, InventoryListType.AllActiveKitProducts))
+    End Sub
+
+    ''' <summary>The UPCs of each active product.</summary>
+    Public Sub RunProductUPCsReport(ByVal Destination As modPrinting.ViewPrintEnum)
+        Dim Report As New rptINVProductupcs
+        Report.Products = GetInventoryProductList(InventoryListType.ActiveProducts, InventorySortOrder.ByCode, Nothing)
+        ShowTitled(Destination, Report, "Product UPCs", DisplayInventoryListType(, InventoryListType.ActiveProducts))
+    End Sub
+
+    ''' <summary>A count line for each case size a vendor sells an active product in, with the product's bin location at the location.</summary>
+    Public Sub RunInventoryCountSheetExtendedReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Location As FinancialEntity)
+        Dim Report As New rptINVInventoryCountSheetExtended
+        Dim InventoryProducts As New InventoryProductList
+        InventoryProducts.DBFind(True, InventoryProductList.DBFindEnum.ByInventoryID, Location.InventoryID)
+        Report.InventoryProducts = InventoryProducts
+        Report.Products = GetInventoryProductList(InventoryListType.AllActiveNonKitProducts, InventorySortOrder.ByProductGroup, Nothing)
+        ShowTitled(Destination, Report, "Inventory Count Sheet Extended", DisplayInventoryListType(Location, InventoryListType.AllActiveNonKitProducts))
+    End Sub
+
+    ''' <summary>The products on the invoices finalized in the period, with the quantity, price and tax of each.</summary>
+    Public Sub RunProductList2Report(ByVal Destination As modPrinting.ViewPrintEnum, ByVal StartDate As Date, ByVal EndDate As Date)
+        Dim Report As New rptINVProductList2
+        Dim Invoices As New InvoiceList
+        Invoices.DBFind(InvoiceList.DBFindEnum.AllFinalized, Nothing, StartDate, EndDate)
+        If Invoices.Count > 0 Then Report.InvoiceDetails.DBFind(True, InvoiceDetailList.DBFindEnum.ByInvoiceIDList, Invoices.BuildInvoiceIDList)
+        Report.InvoiceDetails.ActivateFilter("", "ProductID ASC", DataViewRowState.CurrentRows)
+        ShowTitled(Destination, Report, "Product List", TransactionSubtitle(StartDate, EndDate))
+    End Sub
+
+    ''' <summary>The quantity of each product sold in the period, at its wholesale cost.</summary>
+    Public Sub RunINVProductSalesByDetailsReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Location As FinancialEntity, ByVal StartDate As Date, ByVal EndDate As Date)
+        Dim Sales As New InventoryDetailList
+        Sales.DBFind(True, InventoryDetailList.DBFindEnum.ByType, InventoryDetail.InventoryDetailType.InventorySale, StartDate, EndDate)
+        Dim Report As New rptINVProductSalesByDetails With {.StartDate = StartDate, .EndDate = EndDate, .InventoryDetails = Sales, .InventoryLocations = LocationList(Location)}
+        Report.Products = GetInventoryProductList(InventoryListType.AllProducts, InventorySortOrder.ByCode, Report.InventoryLocations)
+        ShowTitled(Destination, Report, "Product Sales By Details", DisplayInventoryListType(Location) & " " & StartDate.ToShortDateString & " to " & EndDate.ToShortDateString)
+    End Sub
+
+    ''' <summary>Each customer's sales, tax and commission in the period.</summary>
+    Public Sub RunSalesCommissionReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Customers As FinancialEntityList, ByVal StartDate As Date, ByVal EndDate As Date)
+        Dim Report As New rptINVSalesCommissionReport With {.StartDate = StartDate, .EndDate = EndDate, .AllCustomers = True}
+        Report.Customers = Customers
+        Report.Products = GetInventoryProductList(InventoryListType.AllProducts, InventorySortOrder.ByCode, Nothing)
+        Report.Title = "Sales Commissions"
+        ShowReport(Destination, Report, "", 1)
+    End Sub
+
+    ''' <summary>The taxable sales and each tax of every product, over the customers' price lists.</summary>
+    Public Sub RunSalesTaxMultiReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Customers As FinancialEntityList, ByVal StartDate As Date, ByVal EndDate As Date)
+        Dim Report As New rptINVSalesTaxMulti With {.StartDate = StartDate, .EndDate = EndDate}
+        Report.Customers = Customers
+        Report.Products = GetInventoryProductList(InventoryListType.AllProducts, InventorySortOrder.ByCode, Nothing)
+        ShowTitled(Destination, Report, "Sales Tax", CustomersTitle(Customers) & " " & StartDate.ToShortDateString & " to " & EndDate.ToShortDateString)
+    End Sub
+
+    ''' <summary>The product's transactions at the location in the period with its stock on hand after each, found as RunInventoryTransDetailReport finds them.</summary>
+    Public Sub RunInventoryTransExtraLastCostReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Product As Product, ByVal Location As FinancialEntity, ByVal dtStart As Date, ByVal dtEnd As Date)
+        Dim Journal As New JournalList
+        Dim Accounts As AccountList = Product.LoadAccounts(Location.EntityID)
+        Dim OnHand As Account = Accounts.Find(AccountList.AccountType.INVENTORY_QTY_ONHAND, Location, Nothing, Product.ProductID)
+        Dim Adjustments As Account = Accounts.Find(AccountList.AccountType.INVENTORY_QTY_ADJUSTMENTS, Location, Nothing, Product.ProductID)
+        If OnHand IsNot Nothing Then
+            Journal.DBFind(True, JournalList.DBFindEnum.ByAccountID, OnHand.AccountID)
+            If Adjustments IsNot Nothing Then Journal.DBFind(False, JournalList.DBFindEnum.ByAccountID, Adjustments.AccountID)
+        End If
+        Dim Transactions As New TransactionList
+        Transactions.DBFind(TransactionList.DBFindEnum.ByProductID_ALL, Product.ProductID, 0, dtStart, dtEnd)
+        Transactions.ActivateFilter("InventoryID = " & Location.InventoryID, "DatePosted DESC, TransactionID DESC")
+        Dim Report As New rptINVTransExtraLastCost With {.Product = Product, .Journal = Journal, .AccountType = AccountList.AccountType.INVENTORY_QTY_ONHAND}
+        Report.Transactions = Transactions
+        ShowTitled(Destination, Report, "Inventory Item Details", TransactionSubtitle(dtStart, dtEnd))
+    End Sub
+
+    ''' <summary>
+    ''' The cost of the goods the site's own commissary (the default sale fund) sold from the
+    ''' location in the period, by product group.
+    ''' </summary>
+    Public Sub RunOnsiteCOGSReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Location As FinancialEntity, ByVal StartDate As Date, ByVal EndDate As Date)
+        Dim Sales As FinancialEntity = GlobalSettings.SiteFunds.Find(GlobalSettings.UserOptions.DefaultSaleEntityID)
+        Dim Report As New rptINVOnsiteCOGS With {.StartDate = StartDate, .EndDate = EndDate, ._InventoryLocations = LocationList(Location)}
+        Report.Customer = Sales
+        Report.Inventory = Location
+        Report.CustomerName = Sales.DisplayName
+        ShowTitled(Destination, Report, "Onsite Cost of Goods Sold", DisplayInventoryListType(Location) & " " & StartDate.ToShortDateString & " to " & EndDate.ToShortDateString)
+    End Sub
+
+#End Region
+
+
 End Module
