@@ -176,7 +176,10 @@ Partial Module modReports
         Report.Products = InventoryProducts
         Report.StartDate = dtStart
         Report.EndDate = dtEnd
-        Products.DBFind(True, InventoryProductList.DBFindEnum.All, Nothing)
+        ' The stock records of the locations reported on: the report finds one for each product.
+        For Each Location As FinancialEntity In InventoryLocations
+            Products.DBFind(False, InventoryProductList.DBFindEnum.ByInventoryID, Location.InventoryID)
+        Next
         InventoryProductList_ProductsReceved.DBFind(True, InventoryDetailList.DBFindEnum.ByType, InventoryDetail.InventoryDetailType.InventoryReceipt, dtStart, dtEnd)
         InventoryProductList_ProductsR.DBFind(True, InventoryDetailList.DBFindEnum.ByType, InventoryDetail.InventoryDetailType.InventoryAdjustmentCount, dtStart, dtEnd)
         ' Lost and damage rows go into AdjustedReceived, and reversal rows go into ProductsC

@@ -477,15 +477,15 @@ Partial Module modReports
     End Sub
 
     ''' <summary>
-    ''' The cost of the goods the site's own commissary (the default sale fund) sold from the
+    ''' The cost of the goods the site's onsite customer (its own commissary) sold from the
     ''' location in the period, by product group.
     ''' </summary>
     Public Sub RunOnsiteCOGSReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Location As FinancialEntity, ByVal StartDate As Date, ByVal EndDate As Date)
-        Dim Sales As FinancialEntity = GlobalSettings.SiteFunds.Find(GlobalSettings.UserOptions.DefaultSaleEntityID)
+        Dim Onsite As FinancialEntity = GlobalSettings.CustomerSites.Find(GlobalSettings.UserOptions.OnsiteCustomerID)
         Dim Report As New rptINVOnsiteCOGS With {.StartDate = StartDate, .EndDate = EndDate, ._InventoryLocations = LocationList(Location)}
-        Report.Customer = Sales
+        Report.Customer = Onsite
         Report.Inventory = Location
-        Report.CustomerName = Sales.DisplayName
+        Report.CustomerName = Onsite.DisplayName
         ShowTitled(Destination, Report, "Onsite Cost of Goods Sold", DisplayInventoryListType(Location) & " " & StartDate.ToShortDateString & " to " & EndDate.ToShortDateString)
     End Sub
 

@@ -43,6 +43,10 @@ Public Class rptINVInventoryReorder
         End Set
     End Property
 
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
     Private _iPageNumber As Long = 0
     Private _sTitle As String = ""
     Public Property Title As String

@@ -51,6 +51,7 @@ Partial Class ucINVPrinting
         'lblTitle
         '
         Me.lblTitle.Location = New System.Drawing.Point(16, 8)
+        Me.lblTitle.Name = "lblTitle"
         Me.lblTitle.Size = New System.Drawing.Size(400, 24)
         Me.lblTitle.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold)
         Me.lblTitle.Text = "Inventory Reports"
@@ -58,60 +59,70 @@ Partial Class ucINVPrinting
         'lblPeriod
         '
         Me.lblPeriod.Location = New System.Drawing.Point(16, 44)
+        Me.lblPeriod.Name = "lblPeriod"
         Me.lblPeriod.Size = New System.Drawing.Size(120, 20)
         Me.lblPeriod.Text = "Select the Period"
         '
         'dtStartDate
         '
         Me.dtStartDate.Location = New System.Drawing.Point(140, 42)
+        Me.dtStartDate.Name = "dtStartDate"
         Me.dtStartDate.Size = New System.Drawing.Size(120, 21)
         Me.dtStartDate.TabIndex = 0
         '
         'lblTo
         '
         Me.lblTo.Location = New System.Drawing.Point(266, 44)
+        Me.lblTo.Name = "lblTo"
         Me.lblTo.Size = New System.Drawing.Size(20, 20)
         Me.lblTo.Text = "to"
         '
         'dtEndDate
         '
         Me.dtEndDate.Location = New System.Drawing.Point(290, 42)
+        Me.dtEndDate.Name = "dtEndDate"
         Me.dtEndDate.Size = New System.Drawing.Size(120, 21)
         Me.dtEndDate.TabIndex = 1
         '
         'lblInventoryLocation
         '
         Me.lblInventoryLocation.Location = New System.Drawing.Point(16, 72)
+        Me.lblInventoryLocation.Name = "lblInventoryLocation"
         Me.lblInventoryLocation.Size = New System.Drawing.Size(120, 20)
         Me.lblInventoryLocation.Text = "Inventory Location"
         '
         'cmbInventoryLocations
         '
         Me.cmbInventoryLocations.Location = New System.Drawing.Point(140, 70)
+        Me.cmbInventoryLocations.Name = "cmbInventoryLocations"
         Me.cmbInventoryLocations.Size = New System.Drawing.Size(270, 21)
         Me.cmbInventoryLocations.TabIndex = 2
         '
         'lblProduct
         '
         Me.lblProduct.Location = New System.Drawing.Point(16, 100)
+        Me.lblProduct.Name = "lblProduct"
         Me.lblProduct.Size = New System.Drawing.Size(120, 20)
         Me.lblProduct.Text = "Product"
         '
         'cmbProduct
         '
         Me.cmbProduct.Location = New System.Drawing.Point(140, 98)
+        Me.cmbProduct.Name = "cmbProduct"
         Me.cmbProduct.Size = New System.Drawing.Size(270, 21)
         Me.cmbProduct.TabIndex = 3
         '
         'lblReports
         '
         Me.lblReports.Location = New System.Drawing.Point(16, 132)
+        Me.lblReports.Name = "lblReports"
         Me.lblReports.Size = New System.Drawing.Size(200, 20)
         Me.lblReports.Text = "Choose the Reports"
         '
         'chkInventoryStatus
         '
         Me.chkInventoryStatus.Location = New System.Drawing.Point(32, 156)
+        Me.chkInventoryStatus.Name = "chkInventoryStatus"
         Me.chkInventoryStatus.Size = New System.Drawing.Size(280, 20)
         Me.chkInventoryStatus.TabIndex = 4
         Me.chkInventoryStatus.Text = "Inventory Status"
@@ -119,6 +130,7 @@ Partial Class ucINVPrinting
         'chkOutOfStock
         '
         Me.chkOutOfStock.Location = New System.Drawing.Point(32, 180)
+        Me.chkOutOfStock.Name = "chkOutOfStock"
         Me.chkOutOfStock.Size = New System.Drawing.Size(280, 20)
         Me.chkOutOfStock.TabIndex = 5
         Me.chkOutOfStock.Text = "Out Of Stock Products"
@@ -126,6 +138,7 @@ Partial Class ucINVPrinting
         'chkInventoryAnalysis
         '
         Me.chkInventoryAnalysis.Location = New System.Drawing.Point(32, 204)
+        Me.chkInventoryAnalysis.Name = "chkInventoryAnalysis"
         Me.chkInventoryAnalysis.Size = New System.Drawing.Size(280, 20)
         Me.chkInventoryAnalysis.TabIndex = 6
         Me.chkInventoryAnalysis.Text = "Inventory Analysis"
@@ -133,6 +146,7 @@ Partial Class ucINVPrinting
         'chkInventoryAnalysisTotals
         '
         Me.chkInventoryAnalysisTotals.Location = New System.Drawing.Point(32, 228)
+        Me.chkInventoryAnalysisTotals.Name = "chkInventoryAnalysisTotals"
         Me.chkInventoryAnalysisTotals.Size = New System.Drawing.Size(280, 20)
         Me.chkInventoryAnalysisTotals.TabIndex = 7
         Me.chkInventoryAnalysisTotals.Text = "Inventory Analysis Totals"
@@ -140,6 +154,7 @@ Partial Class ucINVPrinting
         'chkInventoryReorder
         '
         Me.chkInventoryReorder.Location = New System.Drawing.Point(32, 252)
+        Me.chkInventoryReorder.Name = "chkInventoryReorder"
         Me.chkInventoryReorder.Size = New System.Drawing.Size(280, 20)
         Me.chkInventoryReorder.TabIndex = 8
         Me.chkInventoryReorder.Text = "Inventory Reorder"
@@ -147,6 +162,7 @@ Partial Class ucINVPrinting
         'chkStockLocations
         '
         Me.chkStockLocations.Location = New System.Drawing.Point(32, 276)
+        Me.chkStockLocations.Name = "chkStockLocations"
         Me.chkStockLocations.Size = New System.Drawing.Size(280, 20)
         Me.chkStockLocations.TabIndex = 9
         Me.chkStockLocations.Text = "Stock Locations"
@@ -154,6 +170,7 @@ Partial Class ucINVPrinting
         'chkBinLocations
         '
         Me.chkBinLocations.Location = New System.Drawing.Point(32, 300)
+        Me.chkBinLocations.Name = "chkBinLocations"
         Me.chkBinLocations.Size = New System.Drawing.Size(280, 20)
         Me.chkBinLocations.TabIndex = 10
         Me.chkBinLocations.Text = "Bin Locations"
@@ -161,6 +178,7 @@ Partial Class ucINVPrinting
         'chkInventoryItems
         '
         Me.chkInventoryItems.Location = New System.Drawing.Point(32, 324)
+        Me.chkInventoryItems.Name = "chkInventoryItems"
         Me.chkInventoryItems.Size = New System.Drawing.Size(280, 20)
         Me.chkInventoryItems.TabIndex = 11
         Me.chkInventoryItems.Text = "Inventory Items"
@@ -168,6 +186,7 @@ Partial Class ucINVPrinting
         'chkCountSheet
         '
         Me.chkCountSheet.Location = New System.Drawing.Point(32, 348)
+        Me.chkCountSheet.Name = "chkCountSheet"
         Me.chkCountSheet.Size = New System.Drawing.Size(280, 20)
         Me.chkCountSheet.TabIndex = 12
         Me.chkCountSheet.Text = "Inventory Count Sheet"
@@ -175,6 +194,7 @@ Partial Class ucINVPrinting
         'chkCountSheetExtended
         '
         Me.chkCountSheetExtended.Location = New System.Drawing.Point(32, 372)
+        Me.chkCountSheetExtended.Name = "chkCountSheetExtended"
         Me.chkCountSheetExtended.Size = New System.Drawing.Size(280, 20)
         Me.chkCountSheetExtended.TabIndex = 13
         Me.chkCountSheetExtended.Text = "Inventory Count Sheet Extended"
@@ -182,6 +202,7 @@ Partial Class ucINVPrinting
         'chkKits
         '
         Me.chkKits.Location = New System.Drawing.Point(332, 156)
+        Me.chkKits.Name = "chkKits"
         Me.chkKits.Size = New System.Drawing.Size(280, 20)
         Me.chkKits.TabIndex = 14
         Me.chkKits.Text = "Kits"
@@ -189,6 +210,7 @@ Partial Class ucINVPrinting
         'chkProductUPCs
         '
         Me.chkProductUPCs.Location = New System.Drawing.Point(332, 180)
+        Me.chkProductUPCs.Name = "chkProductUPCs"
         Me.chkProductUPCs.Size = New System.Drawing.Size(280, 20)
         Me.chkProductUPCs.TabIndex = 15
         Me.chkProductUPCs.Text = "Product UPCs"
@@ -196,6 +218,7 @@ Partial Class ucINVPrinting
         'chkProductList
         '
         Me.chkProductList.Location = New System.Drawing.Point(332, 204)
+        Me.chkProductList.Name = "chkProductList"
         Me.chkProductList.Size = New System.Drawing.Size(280, 20)
         Me.chkProductList.TabIndex = 16
         Me.chkProductList.Text = "Product List"
@@ -203,6 +226,7 @@ Partial Class ucINVPrinting
         'chkProductSalesByDetails
         '
         Me.chkProductSalesByDetails.Location = New System.Drawing.Point(332, 228)
+        Me.chkProductSalesByDetails.Name = "chkProductSalesByDetails"
         Me.chkProductSalesByDetails.Size = New System.Drawing.Size(280, 20)
         Me.chkProductSalesByDetails.TabIndex = 17
         Me.chkProductSalesByDetails.Text = "Product Sales By Details"
@@ -210,6 +234,7 @@ Partial Class ucINVPrinting
         'chkSalesCommission
         '
         Me.chkSalesCommission.Location = New System.Drawing.Point(332, 252)
+        Me.chkSalesCommission.Name = "chkSalesCommission"
         Me.chkSalesCommission.Size = New System.Drawing.Size(280, 20)
         Me.chkSalesCommission.TabIndex = 18
         Me.chkSalesCommission.Text = "Sales Commissions"
@@ -217,6 +242,7 @@ Partial Class ucINVPrinting
         'chkSalesTax
         '
         Me.chkSalesTax.Location = New System.Drawing.Point(332, 276)
+        Me.chkSalesTax.Name = "chkSalesTax"
         Me.chkSalesTax.Size = New System.Drawing.Size(280, 20)
         Me.chkSalesTax.TabIndex = 19
         Me.chkSalesTax.Text = "Sales Tax"
@@ -224,6 +250,7 @@ Partial Class ucINVPrinting
         'chkOnsiteCOGS
         '
         Me.chkOnsiteCOGS.Location = New System.Drawing.Point(332, 300)
+        Me.chkOnsiteCOGS.Name = "chkOnsiteCOGS"
         Me.chkOnsiteCOGS.Size = New System.Drawing.Size(280, 20)
         Me.chkOnsiteCOGS.TabIndex = 20
         Me.chkOnsiteCOGS.Text = "Onsite Cost of Goods Sold"
@@ -231,6 +258,7 @@ Partial Class ucINVPrinting
         'chkItemDetails
         '
         Me.chkItemDetails.Location = New System.Drawing.Point(332, 324)
+        Me.chkItemDetails.Name = "chkItemDetails"
         Me.chkItemDetails.Size = New System.Drawing.Size(280, 20)
         Me.chkItemDetails.TabIndex = 21
         Me.chkItemDetails.Text = "Inventory Item Details"
@@ -238,6 +266,7 @@ Partial Class ucINVPrinting
         'chkCustomerItemPrice
         '
         Me.chkCustomerItemPrice.Location = New System.Drawing.Point(332, 348)
+        Me.chkCustomerItemPrice.Name = "chkCustomerItemPrice"
         Me.chkCustomerItemPrice.Size = New System.Drawing.Size(280, 20)
         Me.chkCustomerItemPrice.TabIndex = 22
         Me.chkCustomerItemPrice.Text = "Customer Item Pricing"
@@ -245,6 +274,7 @@ Partial Class ucINVPrinting
         'cmdView
         '
         Me.cmdView.Location = New System.Drawing.Point(16, 412)
+        Me.cmdView.Name = "cmdView"
         Me.cmdView.Size = New System.Drawing.Size(88, 32)
         Me.cmdView.TabIndex = 23
         Me.cmdView.Text = "View"
@@ -252,6 +282,7 @@ Partial Class ucINVPrinting
         'cmdPrint
         '
         Me.cmdPrint.Location = New System.Drawing.Point(112, 412)
+        Me.cmdPrint.Name = "cmdPrint"
         Me.cmdPrint.Size = New System.Drawing.Size(88, 32)
         Me.cmdPrint.TabIndex = 24
         Me.cmdPrint.Text = "Print"
@@ -259,6 +290,7 @@ Partial Class ucINVPrinting
         'CmdClose
         '
         Me.CmdClose.Location = New System.Drawing.Point(208, 412)
+        Me.CmdClose.Name = "CmdClose"
         Me.CmdClose.Size = New System.Drawing.Size(88, 32)
         Me.CmdClose.TabIndex = 25
         Me.CmdClose.Text = "Close"
