@@ -118,7 +118,7 @@ Public Class PasswordHistory
     ''' Ends the user's newest history entry and records the user's current password bytes as a
     ''' new open entry. Nothing, Web2FA users and internal users are skipped.
     ''' </summary>
-    Public Shared Sub ExpireAndCreate(ByRef user As User, Optional ResetUserID As Integer = 0)
+    Public Shared Sub ExpireAndCreate(ByVal user As User, Optional ResetUserID As Integer = 0)
 
         If user Is Nothing OrElse user.Web2FA OrElse user.IsInternal Then
             Exit Sub 'Web users do not have passwords

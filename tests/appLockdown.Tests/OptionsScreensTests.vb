@@ -190,4 +190,42 @@ Public Class OptionsScreensTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub PasswordChangedFromTheProgramMenuClosesTheDialogAndClearsTheForcedReset()
+        Dim Admin As User = Globals.GlobalSettings.CurrentUser
+        Dim Clerk As New User
+        Clerk.UserName = "PWCHANGE"
+        Clerk.FirstName = "Forced"
+        Clerk.LastName = "Reset"
+        Clerk.Password = "Secret#2026"
+        Clerk.ForcePasswordReset = True
+        Clerk.IsActive = True
+        Clerk.DBNew(Nothing)
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Dim Result As DialogResult = DialogResult.None
+        Window.OnDialog = Function(f As Form)
+                              If Not TypeOf f Is frmPasswordEdit OrElse Result <> DialogResult.None Then Return ReportScreenTests.Record(Seen)(f)
+                              f.Controls.Find("txtCurrentPassword", True).Single().Text = "Secret#2026"
+                              f.Controls.Find("txtNewPassword", True).Single().Text = "Changed#2027"
+                              f.Controls.Find("txtNewPasswordConfirm", True).Single().Text = "Changed#2027"
+                              DirectCast(f.Controls.Find("cmdSave", True).Single(), Button).PerformClick()
+                              Result = If(f.DialogResult = DialogResult.None, DialogResult.Abort, f.DialogResult)
+                              Return True
+                          End Function
+        Try
+            Globals.GlobalSettings.CurrentUser = Clerk
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Password"))
+        Finally
+            Globals.GlobalSettings.CurrentUser = Admin
+            Window.Close()
+        End Try
+        Assert.Empty(Seen)
+        Assert.Equal(DialogResult.OK, Result)
+        Dim Saved As New UserList
+        Saved.DBFind(UserList.DBFindEnum.ByUserID, Clerk.UserID)
+        Assert.False(Saved(0).ForcePasswordReset)
+        Assert.True(Saved(0).IsPasswordMatch("CHANGED#2027"))
+    End Sub
+
 End Class
