@@ -1,7 +1,8 @@
 ' Stand-in for the maker's software update server: hosts SoftwareUpdateService on this machine.
 ' Start: UpdateService.exe PACKAGEFOLDER [PORT]; it listens on
 ' http://127.0.0.1:PORT/SoftwareUpdateService.svc (PORT 8733 by default, the address in 017's
-' App.config) until Enter. It speaks basicHttpBinding, the binding 017's App.config names under Mono.
+' App.config) until Enter, or, started in the background, until it is killed. It speaks
+' basicHttpBinding, the binding 017's App.config names under Mono.
 
 Public Class UpdateServiceHost
     Implements IDisposable
@@ -43,7 +44,8 @@ Module Program
         End If
         Using Host As New UpdateServiceHost(args(0), If(args.Length > 1, CInt(args(1)), 8733))
             Console.WriteLine("SoftwareUpdateService stand-in at " & Host.Address.ToString & " serving " & args(0) & "; Enter stops it")
-            Console.ReadLine()
+            ' Without a console (started in the background) it runs until it is killed.
+            If Console.ReadLine() Is Nothing Then Threading.Thread.Sleep(Threading.Timeout.Infinite)
         End Using
     End Sub
 End Module
