@@ -75,4 +75,33 @@ Public Class InterfaceScreenTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub PreordersImportedFromTheProgramMenuAreTheResidentsPreorders()
+        ' A new site with a resident and a product: the file names the resident's ID, the
+        ' product's order code and the quantity in fixed columns.
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("PRE" & Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper, FinancialEntity.EntityGroupEnum.Resident, 1500)
+        Dim Soap As New Product
+        Soap.ShortDescription = "PREORDER SOAP"
+        Soap.OrderCode = New Random().Next(8000, 8999)
+        Soap.IsActive = True
+        Soap.DBNew()
+        ' The customer sites are read after the login (DBLoadAfterUser).
+        Globals.GlobalSettings.LoadCustomerSites()
+        Dim FileName As String = Globals.GlobalSettings.StationConfig.SharedFolder & "\preorders.txt"
+        File.WriteAllText(FileName, Resident.ResidentIDString.PadRight(10) & Soap.OrderCode.ToString & " 2" & vbCrLf)
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Try
+            Window.OnDialog = ReportScreenTests.Record(Seen)
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Import Preorders"))
+        Finally
+            Window.Close()
+            File.Delete(FileName)
+        End Try
+        Assert.Empty(Seen)
+        Dim Preorders As New PreorderList
+        Preorders.DBFind(True, PreorderList.DBFindEnum.AllUnposted, 0)
+        Assert.Equal(2, Preorders.Find(Resident.EntityID, Soap.ProductID).QtyOrdered)
+    End Sub
+
 End Class

@@ -2073,4 +2073,23 @@ INSERT INTO [dbo].[Registry] ([Priority], [ID], [Name], [Value]) VALUES (500, 0,
 INSERT INTO [dbo].[Registry] ([Priority], [ID], [Name], [Value]) VALUES (500, 0, 'ChkYtxtBankInfo', '0.00462962962962963')
 INSERT INTO [dbo].[Registry] ([Priority], [ID], [Name], [Value]) VALUES (500, 0, 'ChkXtxtAccountInfo', '0.104166666666667')
 INSERT INTO [dbo].[Registry] ([Priority], [ID], [Name], [Value]) VALUES (500, 0, 'ChkYtxtAccountInfo', '0.00462962962962963')
+-- The rows the first run's later data steps make on a new site, as they save them (the ADMIN user
+-- saving): DatabaseUpgrade.UpgradeVersion96Data, the onsite customer site Main Site on its price
+-- list Default Pricing (the site's code, which a blank database cannot know, is left for its
+-- customer screen) and the option OnsiteCustomerID; UpgradeVersion190Data, the inventory location
+-- Main Inventory that the Commissary sells from, for the Main Site customer.
+INSERT INTO [dbo].[Entities] ([Name], [SSN], [SSNString], [BookingID], [IsActive], [DateOpened], [DateClosed], [Comment], [Birthday], [Gender], [SoundexLastName], [EntityGroup], [LedgerReference], [CollectPercent], [CollectPriority], [CashOnlySales], [PrivilegeLevel], [EthnicCode], [PayrollCollectionPercent], [PrimarySavingsBankAccountID], [ScheduledReleaseDate], [AvgBalancePayrollCollection]) VALUES ('Main Site', 0, '1b3d999b2aed4e77a8cf9ab017c7e341', 'NonResident', 1, GETDATE(), GETDATE(), '', '1800-01-01', 'M', '0', 5, 1, 100, 1, 0, 5, -1, 100, 0, '1900-01-01', 0)
+INSERT INTO [dbo].[Transactions] ([UserID], [StationID], [GUIDReference], [CashDrawerID], [TransactionType], [CommentOrig], [BankAccountID], [IsActive], [PrimaryEntityID], [CollectPriority], [CollectPercent], [IsPosted]) VALUES (1, 1, 'df52494fb9484afc924d1689319208e7', 1, 12000, 'OPENING ACCOUNT', 1, 1, 4, 1, 100, 1)
+INSERT INTO [dbo].[Accounts] ([EntityID], [AccountNumber], [SubAccountKey], [Type], [IsDebitBalance], [BankAccountID]) VALUES (4, 2400, 1, 2, 0, 0)
+INSERT INTO [dbo].[Accounts] ([EntityID], [AccountNumber], [SubAccountKey], [Type], [IsDebitBalance], [BankAccountID]) VALUES (4, 1400, 1, 1, 1, 0)
+INSERT INTO [dbo].[EntityHistory] ([EntityID], [UserID], [IsLocationChange], [IsIDChange], [SSN], [IsPerDiemChange], [IsPinChange]) VALUES (4, 1, 1, 1, '1b3d999b2aed4e77a8cf9ab017c7e341', 1, 1)
+INSERT INTO [dbo].[Registry] ([Priority], [ID], [Name], [Value]) VALUES (500, 0, 'CustSiteLedgerRef', '1')
+INSERT INTO [dbo].[PriceLists] ([Name], [DateLastUpdated]) VALUES ('Default Pricing', GETDATE())
+INSERT INTO [dbo].[CustomerDetails] ([EntityID], [IsExport], [PriceListID], [ExportFormat], [ImportFormat], [RcptAuthorizeStatement], [ReportPrintSepPullRcpts], [PrintZeroItemReceipts], [IsWebPackCustomer], [DefaultNormalCreditReason], [DefaultMassCreditReason], [DBDeductionIntervalType], [WebserviceFileTransfer]) VALUES (4, 1, 1, 60, 60, 'By signing, I authorize the deduction of funds from my account.', 1, -1, 1, '00000000-0000-0000-0000-000000000000', '00000000-0000-0000-0000-000000000000', 5, 1)
+INSERT INTO [dbo].[Registry] ([Priority], [ID], [Name], [Value]) VALUES (500, 0, 'OnsiteCustomerID', '4')
+INSERT INTO [dbo].[Entities] ([Name], [SSN], [SSNString], [BookingID], [IsActive], [DateOpened], [DateClosed], [Comment], [Birthday], [Gender], [SoundexLastName], [EntityGroup], [LedgerReference], [CollectPercent], [CollectPriority], [CashOnlySales], [PrivilegeLevel], [EthnicCode], [PayrollCollectionPercent], [PrimarySavingsBankAccountID], [ScheduledReleaseDate], [AvgBalancePayrollCollection]) VALUES ('Main Inventory', 0, '626d37d246bd4eaea22312133584751d', 'NonResident', 1, GETDATE(), GETDATE(), '', '1800-01-01', 'M', '0', 7, 0, 100, 1, 0, 5, -1, 100, 0, '1900-01-01', 0)
+INSERT INTO [dbo].[Transactions] ([UserID], [StationID], [GUIDReference], [CashDrawerID], [TransactionType], [CommentOrig], [BankAccountID], [IsActive], [PrimaryEntityID], [CollectPriority], [CollectPercent], [IsPosted]) VALUES (1, 1, '502abe2000234a378b215cc7ba19e82e', 1, 12000, 'Opening Entity', 1, 1, 5, 1, 100, 0)
+INSERT INTO [dbo].[EntityHistory] ([EntityID], [UserID], [IsLocationChange], [IsIDChange], [SSN], [IsPerDiemChange], [IsPinChange]) VALUES (5, 1, 1, 1, '626d37d246bd4eaea22312133584751d', 1, 1)
+UPDATE [dbo].[Entities] SET [CustomerID] = 4, [InventoryID] = 5 WHERE [EntityID] = 1
+UPDATE [dbo].[Transactions] SET [InventoryID] = 5
 INSERT INTO [dbo].[RegPriorityAssignments] ([Name], [Priority]) SELECT [Name], [Priority] FROM [dbo].[Registry] WHERE [Name] <> 'DBVersion'
