@@ -26,8 +26,11 @@ Public Class WSTokenManager
 
 	''' <summary>
 	''' The verification answer encrypted with the access token (hex text), as the services expect it.
+	''' A site has no token until one is set, and text that is no AES key in hex is none: the answer
+	''' is then empty, so the credentials can still be made and the service refuses a call with them.
 	''' </summary>
 	Public Shared Function CreateEncryptedAnswer(ByVal AccessToken As String) As String
+		If Not {32, 48, 64}.Contains(AccessToken.Length) OrElse Not AccessToken.All(AddressOf Uri.IsHexDigit) Then Return ""
 		Dim Encrypted() As Byte = Crypto.EncryptAES(modMisc.CryptoComponents.VerificationString, HexStringToByteArray(AccessToken), modMisc.CryptoComponents.TokenIV)
 		Return System.Text.Encoding.Unicode.GetString(Encrypted)
 	End Function

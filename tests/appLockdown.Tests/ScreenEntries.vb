@@ -20,9 +20,6 @@ Public Class ScreenEntries
     Public OnDialog As Func(Of Form, Boolean)
 
     Public Sub New()
-        ' The site's transfer access token, as the administrator options save it: the screens'
-        ' web-service wrappers encrypt their answer with it when they are made.
-        If Globals.GlobalSettings.UserOptions.LockdownTransferAccessToken = "" Then Globals.GlobalSettings.UserOptions.LockdownTransferAccessToken = Guid.NewGuid.ToString("N")
         MainForm = New Form1
         TFGlobals.MainForm = MainForm
         MainForm.Show()

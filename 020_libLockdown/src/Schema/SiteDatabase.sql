@@ -1964,7 +1964,9 @@ INSERT INTO [dbo].[Registry] ([Priority], [ID], [Name], [Value]) VALUES (500, 0,
 -- the retained earnings account, the bank account (with its check group and ledger accounts),
 -- Cash Drawer #1, the ADMIN user (password SERVICE), the Main balance type, the Commissary,
 -- General Fund and Over / Short funds with their accounts and opening transactions, the ten
--- product groups, the funds' user options and the Microsoft Money check format.
+-- product groups, the funds' user options and the Microsoft Money check format. Then the rows of
+-- the later data steps that a new site needs: the Default Facility (UpgradeVersion193Data) and
+-- each user's assignment to it (UpgradeVersion194Data), without which no one can log in.
 INSERT INTO [dbo].[Transactions] ([UserID], [StationID], [GUIDReference], [CashDrawerID], [TransactionType], [CommentOrig], [BankAccountID], [IsActive], [PrimaryEntityID], [CollectPriority], [CollectPercent], [IsPosted]) VALUES (1, 1, '7a7f1d8e314646adb1dcb0e01f92ea20', 1, 17000, 'Creating Primary Bank Account', 1, 1, 0, 1, 100, 0)
 INSERT INTO [dbo].[Transactions] ([UserID], [StationID], [GUIDReference], [CashDrawerID], [TransactionType], [CommentOrig], [BankAccountID], [IsActive], [PrimaryEntityID], [CollectPriority], [CollectPercent], [IsPosted]) VALUES (1, 1, 'dd910b03f9de4c79bdf645153127c97f', 1, 12000, 'OPENING ACCOUNT', 1, 1, 1, 1, 100, 1)
 INSERT INTO [dbo].[Transactions] ([UserID], [StationID], [GUIDReference], [CashDrawerID], [TransactionType], [CommentOrig], [BankAccountID], [IsActive], [PrimaryEntityID], [CollectPriority], [CollectPercent], [IsPosted]) VALUES (1, 1, '8f57f71157db41969b10dfcbfb3bc24e', 1, 12000, 'OPENING ACCOUNT', 1, 1, 2, 1, 100, 1)
@@ -2074,3 +2076,5 @@ INSERT INTO [dbo].[Registry] ([Priority], [ID], [Name], [Value]) VALUES (500, 0,
 INSERT INTO [dbo].[Registry] ([Priority], [ID], [Name], [Value]) VALUES (500, 0, 'ChkXtxtAccountInfo', '0.104166666666667')
 INSERT INTO [dbo].[Registry] ([Priority], [ID], [Name], [Value]) VALUES (500, 0, 'ChkYtxtAccountInfo', '0.00462962962962963')
 INSERT INTO [dbo].[RegPriorityAssignments] ([Name], [Priority]) SELECT [Name], [Priority] FROM [dbo].[Registry] WHERE [Name] <> 'DBVersion'
+INSERT INTO [dbo].[Facilities] ([Name], [IsActive], [AllowedUserID], [FacilityCode]) VALUES ('Default Facility', 1, 0, '')
+UPDATE [dbo].[Users] SET [DefaultFacilityID] = (SELECT MIN([FacilityID]) FROM [dbo].[Facilities]) WHERE [IsGroupTemplate] = 0
