@@ -96,7 +96,7 @@ Public Class LockdownUpdateService
 					'UserLogin
 					'setting the current user is part of the UserLogin's goodresults 
 					For Each user In Me._Users
-						If Init.LoginUser(site, user, "YOUR_SERVICE_USER_PASSWORD") Then
+						If Init.LoginUser(site, user, "<service-user-password>") Then
 
 							libLockdown.Globals.GlobalSettings.CurrentUser.IsServiceUser = True
 							_Identifier = CStr(libLockdown.Globals.GlobalSettings.UserOptions.EmailSiteCode(""))

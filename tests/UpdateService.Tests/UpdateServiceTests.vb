@@ -45,7 +45,7 @@ Public Class UpdateServiceTests
             u.UserName = ServiceUser
             u.FirstName = "Update"
             u.LastName = "Service"
-            u.Password = "YOUR_SERVICE_USER_PASSWORD"
+            u.Password = "<service-user-password>"
             u.IsActive = True
             Dim Facility As Facility = New FacilityList().NewFacility
             Facility.Name = "COUNTY JAIL"
