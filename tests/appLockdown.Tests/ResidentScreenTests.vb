@@ -4,7 +4,9 @@ Imports Infragistics.Win.UltraWinExplorerBar
 ''' <summary>
 ''' The resident and transaction areas of the main window: the resident account screen opened
 ''' from the explorer bar for a resident the test made, money received on it through its own
-''' Receive Money dialog, and each menu and explorer entry of both areas opening its screen.
+''' Receive Money dialog, each menu and explorer entry of both areas opening its screen, and a
+''' new site's ADMIN logging in and opening the resident screen before the site has a transfer
+''' access token.
 ''' </summary>
 <Collection("Program")>
 Public Class ResidentScreenTests
