@@ -4,7 +4,9 @@ Imports Infragistics.Win.UltraWinExplorerBar
 ''' <summary>
 ''' The resident and transaction areas of the main window: the resident account screen opened
 ''' from the explorer bar for a resident the test made, money received on it through its own
-''' Receive Money dialog, and each menu and explorer entry of both areas opening its screen.
+''' Receive Money dialog, each menu and explorer entry of both areas opening its screen, and a
+''' new site's ADMIN logging in and opening the resident screen before the site has a transfer
+''' access token.
 ''' </summary>
 <Collection("Program")>
 Public Class ResidentScreenTests
@@ -85,6 +87,33 @@ Public Class ResidentScreenTests
             Assert.True(Failed.Count = 0, String.Join(vbLf, Failed))
         Finally
             Window.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AdminLogsInToANewSiteAndOpensTheResidentScreenWithNoAccessToken()
+        ' A site made as Admin Options' New Site makes it, then opened and logged into as ADMIN
+        ' (password SERVICE) as the program's start does, in a state of its own.
+        Dim Program As Globals = Globals.GlobalSettings
+        Dim NewSite As Site = New SiteList().NewSite
+        NewSite.Name = "NEW SITE"
+        NewSite.DBNew(Program.SiteDatabase)
+        Globals.InitGlobalSettings()
+        Globals.GlobalSettings.StationConfig = Program.StationConfig
+        Globals.GlobalSettings.SiteDatabase = Program.SiteDatabase
+        Globals.GlobalSettings.SiteRegistry = Program.SiteRegistry
+        Dim Window As ScreenEntries = Nothing
+        Try
+            Dim Initializer As New DatabaseInitializer
+            Initializer.InitializeSite(NewSite, Update.ProcessTypes.Unspecified, "", True)
+            Assert.True(Initializer.LoginUser(NewSite, "ADMIN", "SERVICE"))
+            Assert.Equal("", Globals.GlobalSettings.UserOptions.LockdownTransferAccessToken)
+            Window = New ScreenEntries
+            Dim Shown As String = Window.Click("E", "EditInmate")
+            Assert.True(Shown = "ucInmate", Shown & " " & Window.WhyNot("ucInmate"))
+        Finally
+            If Window IsNot Nothing Then Window.Close()
+            Globals.GlobalSettings = Program
         End Try
     End Sub
 
