@@ -91,7 +91,7 @@ Public Class ResidentBillingScreenTests
     End Sub
 
     ''' <summary>The resident account screen opened from the main window's explorer bar.</summary>
-    Private Shared Function OpenResidentScreen(ByVal Window As ScreenEntries) As ucInmate
+    Friend Shared Function OpenResidentScreen(ByVal Window As ScreenEntries) As ucInmate
         ScreenEntries.ClickItem(Window.MainForm, MainWindowTests.Find(Of UltraExplorerBar)(Window.MainForm, "UltraExplorerBar1"), "EditInmate")
         Dim Screen As ucInmate = TryCast(Window.TopScreen(), ucInmate)
         Assert.True(Screen IsNot Nothing, Window.WhyNot("ucInmate"))
@@ -110,7 +110,7 @@ Public Class ResidentBillingScreenTests
     ''' Dialog work that fills a dialog of type T once and presses its Save button; message boxes
     ''' are noted and answered, and the dialog still open after 3 s is closed.
     ''' </summary>
-    Private Shared Function SaveDialog(Of T As Form)(ByVal Fill As Action(Of T), Optional ByVal Messages As List(Of String) = Nothing) As Func(Of Form, Boolean)
+    Friend Shared Function SaveDialog(Of T As Form)(ByVal Fill As Action(Of T), Optional ByVal Messages As List(Of String) = Nothing) As Func(Of Form, Boolean)
         Dim Saved As Boolean = False
         Dim Waited As Integer = 0
         Return Function(f As Form)
@@ -128,7 +128,7 @@ Public Class ResidentBillingScreenTests
     End Function
 
     ''' <summary>Notes a message box and presses its Yes button.</summary>
-    Private Shared Function AnswerYes(ByVal f As Form, ByVal Messages As List(Of String)) As Boolean
+    Friend Shared Function AnswerYes(ByVal f As Form, ByVal Messages As List(Of String)) As Boolean
         If f.GetType.Name <> "MessageBoxForm" Then Return False
         Messages.Add(MessageText(f))
         Dim Yes As Button = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")

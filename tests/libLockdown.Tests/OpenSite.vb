@@ -58,6 +58,8 @@ Public Module OpenSite
         Drawers.DBFind(CashDrawerList.DBFindEnum.All, 0)
         Dim Drawer As CashDrawer = Drawers.Item(0)
         Globals.GlobalSettings.CashDrawer = Drawer
+        ' The savings drawer of the options (the first drawer on a new site), as the login loads it.
+        Globals.GlobalSettings.LoadSavingsCashDrawer()
     End Sub
 
     Public Bank As BankAccount
