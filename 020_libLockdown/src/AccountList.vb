@@ -587,7 +587,7 @@ Public Class AccountList
             Case AccountType.ASSET_CASH_DRAWER
                 a.IsDebitBalance = True
                 a.Type = Account.AccountType.Asset
-            Case AccountType.ASSET_RESIDENT_DEBT
+            Case AccountType.ASSET_RESIDENT_DEBT, AccountType.AR_STOP_LOSS_RECV, AccountType.AR_INTER_ENTITY_AR
                 a.Type = Account.AccountType.Asset
                 a.IsDebitBalance = True
             Case AccountType.ASSET_VENDOR_RECEIVABLES
@@ -1434,6 +1434,10 @@ Public Class AccountList
                 Return ExtraID
 
             Case AccountType.ASSET_RESIDENT_DEBT
+                Return SecEntity.LedgerReference
+
+            Case AccountType.AR_STOP_LOSS_RECV, AccountType.AR_INTER_ENTITY_AR
+                ' A fund's receivable from each entity that owes it, as a resident's debt account.
                 Return SecEntity.LedgerReference
 
             Case AccountType.ASSET_VENDOR_RECEIVABLES

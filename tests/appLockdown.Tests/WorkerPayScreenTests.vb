@@ -15,25 +15,7 @@ Public Class WorkerPayScreenTests
 
     <Fact>
     Public Sub WorkerPayListsTheFacilitysWorkers()
-        Dim Facility As Integer = Globals.GlobalSettings.CurrentFacility.FacilityID
-        Dim Worker As FinancialEntity = OpenSite.OpenEntity("WRK" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 0)
-        Dim Job As ResidentWorkerJob = New ResidentWorkerJobList().NewResidentWorkerJob
-        Job.Name = "LAUNDRY"
-        Job.IsActive = True
-        Job.DefaultDays = 5
-        Job.FacilityID = Facility
-        Job.DBNew()
-        Dim Grade As JobPayGrade = New JobPayGradesList().NewJobPayGrades
-        Grade.JobID = Job.ResidentWorkerJobID
-        Grade.Name = "WASHER"
-        Grade.GradeLevel = 1
-        Grade.PayRateDaily = 300
-        Grade.IsActive = True
-        Grade.DBNew()
-        Dim Assignment As JobAssignment = Worker.CreateJobAssignment(Job, Grade, Facility)
-        Assignment.UnpaidDaysWorked = 3
-        Assignment.DBNew(Nothing)
-
+        Dim Worker As FinancialEntity = NewWorker()
         Dim Window As New ScreenEntries
         Try
             Dim Shown As New List(Of String)
@@ -55,5 +37,52 @@ Public Class WorkerPayScreenTests
             Window.Close()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub WorkerPayPaysTheWorkersAndPrintsTheirReceipts()
+        Dim Fund As FinancialEntity = OpenSite.OpenEntity("PAY" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.SiteFund, 5000)
+        Globals.GlobalSettings.LoadSiteFunds()
+        Globals.GlobalSettings.UserOptions.ResidentWorkerFundID = Fund.EntityID
+        Globals.GlobalSettings.UserOptions.ResidentPayrollReceiptPrint = True
+        Dim Worker As FinancialEntity = NewWorker()
+        Dim Window As New ScreenEntries
+        Try
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Worker Pay"))
+            Dim Screen As ucSimpleWorkerPayment = DirectCast(Window.TopScreen(), ucSimpleWorkerPayment)
+            ' Pay, Yes and Yes: the batch (today's period, one day) is paid and a receipt printed for
+            ' each worker paid.
+            Dim Messages As New List(Of String)
+            Window.OnDialog = Function(f As Form) ResidentBillingScreenTests.AnswerYes(f, Messages)
+            Window.Watch(Sub() MainWindowTests.Find(Of Button)(Screen, "cmdPay").PerformClick())
+            Assert.Contains("Printing receipts for the resident.", Messages)
+            Assert.DoesNotContain("There are no receipts to print.", Messages)
+            Assert.Equal(300, Worker.GetPrimaryAccountBalance(OpenSite.Bank.BankAccountID))
+        Finally
+            Window.Close()
+        End Try
+    End Sub
+
+    ''' <summary>A resident of the facility assigned to a job with 3 unpaid days, $3.00 a day.</summary>
+    Private Shared Function NewWorker() As FinancialEntity
+        Dim Facility As Integer = Globals.GlobalSettings.CurrentFacility.FacilityID
+        Dim Worker As FinancialEntity = OpenSite.OpenEntity("WRK" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 0)
+        Dim Job As ResidentWorkerJob = New ResidentWorkerJobList().NewResidentWorkerJob
+        Job.Name = "LAUNDRY"
+        Job.IsActive = True
+        Job.DefaultDays = 5
+        Job.FacilityID = Facility
+        Job.DBNew()
+        Dim Grade As JobPayGrade = New JobPayGradesList().NewJobPayGrades
+        Grade.JobID = Job.ResidentWorkerJobID
+        Grade.Name = "WASHER"
+        Grade.GradeLevel = 1
+        Grade.PayRateDaily = 300
+        Grade.IsActive = True
+        Grade.DBNew()
+        Dim Assignment As JobAssignment = Worker.CreateJobAssignment(Job, Grade, Facility)
+        Assignment.UnpaidDaysWorked = 3
+        Assignment.DBNew(Nothing)
+        Return Worker
+    End Function
 
 End Class
