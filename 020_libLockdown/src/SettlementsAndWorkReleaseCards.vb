@@ -5,8 +5,8 @@
 Partial Public Class FinancialEntity
 
     ''' <summary>
-    ''' Settles the balances of EntitiesToPay (Balances holds each one's amount in cents by EntityID)
-    ''' into PayFromEntity under one Settlement transaction, in one database transaction: each entity
+    ''' Settles the balances of EntitiesToPay (Balances holds by EntityID the dollar amounts its callers
+    ''' list: primary, Savings1, Savings2) into PayFromEntity under one Settlement transaction, in one database transaction: each entity
     ''' is billed its amount payable to PayFromEntity, and the settlement goes out from
     ''' FromBankAccountID to ToBankAccountID by check (numbered SettlementNumber) or ACH. Returns the
     ''' settlement's transaction ID.
@@ -31,11 +31,15 @@ Partial Public Class FinancialEntity
             End With
             Dim Total As Long = 0
             For Each Entity As FinancialEntity In EntitiesToPay
-                Dim Amount As Long = CLng(Balances(Entity.EntityID))
-                If Amount <= 0 Then Continue For
-                Entity.BillInternal(Settlement, PayFromEntity, Amount, Comment, Transaction.BillTypeEnum.PrimaryBalanceSettlement, FromBankAccountID, 0, CreationDate, CreationDate, "",
-                                    0, 0, 0, False, 0, True, True, Nothing, 0)
-                Total += Amount
+                Dim Amounts As ArrayList = CType(Balances(Entity.EntityID), ArrayList)
+                If Amounts Is Nothing Then Continue For
+                For Slot As Integer = 0 To 2
+                    Dim Amount As Long = CLng(CDec(Amounts(Slot)) * 100)
+                    If Amount <= 0 Then Continue For
+                    Entity.BillInternal(Settlement, PayFromEntity, Amount, Comment, {Transaction.BillTypeEnum.PrimaryBalanceSettlement, Transaction.BillTypeEnum.SavingsMainSettlement, Transaction.BillTypeEnum.SavingsSecondSettlement}(Slot), FromBankAccountID, 0, CreationDate, CreationDate, "",
+                                        0, 0, 0, True, 0, True, True, Nothing, 0)
+                    Total += Amount
+                Next
             Next
             Settlement.WriteAmount = Total
             Settlement.DBUpdate(Nothing)

@@ -32,8 +32,8 @@ Partial Public Class Transaction
         Dim Bucket As ResidentBalanceType.ResidentBalanceTypeEnum = ResidentBalanceType.ResidentBalanceTypeEnum.Unspecified
         If Payer.EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then
             Select Case BillType
-                Case BillTypeEnum.SavingsMain : Bucket = ResidentBalanceType.ResidentBalanceTypeEnum.Savings
-                Case BillTypeEnum.SavingsSecond : Bucket = ResidentBalanceType.ResidentBalanceTypeEnum.SavingsSecondary
+                Case BillTypeEnum.SavingsMain, BillTypeEnum.SavingsMainSettlement : Bucket = ResidentBalanceType.ResidentBalanceTypeEnum.Savings
+                Case BillTypeEnum.SavingsSecond, BillTypeEnum.SavingsSecondSettlement : Bucket = ResidentBalanceType.ResidentBalanceTypeEnum.SavingsSecondary
                 Case BillTypeEnum.SavingsMedical : Bucket = ResidentBalanceType.ResidentBalanceTypeEnum.SavingsMedical
             End Select
         End If

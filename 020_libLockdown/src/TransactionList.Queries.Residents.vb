@@ -89,9 +89,9 @@ Partial Public Class TransactionList
                 db.AddSelectParameter("TransactionID", Value1)
                 db.AddSelectParameter("CheckNumber", 0, ParamTestEnum.GreaterThan)
             Case DBFindEnum.ByCashDrawerID
-                ' The settlements (the history's list) made from the drawer Value1; settlements carry 0.
+                ' The settlements (the history's list) made at the drawer Value1, 0 for every drawer.
                 db.AddSelectParameter("TransactionType", Transaction.TransactionType.Settlement)
-                db.AddSelectParameter("CashDrawerID", Value1)
+                If CLng(Value1) <> 0 Then db.AddSelectParameter("CashDrawerID", Value1)
             Case DBFindEnum.ByPaymentType
                 ' The settlement receipts taken in as the payment type Value1 (SettlementTypeEnum in AddType).
                 db.AddSelectParameter("TransactionType", Transaction.TransactionType.SettlementReceipt)
