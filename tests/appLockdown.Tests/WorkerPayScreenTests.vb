@@ -58,6 +58,7 @@ Public Class WorkerPayScreenTests
             Assert.DoesNotContain("There are no receipts to print.", Messages)
             Assert.Equal(300, Worker.GetPrimaryAccountBalance(OpenSite.Bank.BankAccountID))
         Finally
+            Globals.GlobalSettings.UserOptions.ResidentPayrollReceiptPrint = False
             Window.Close()
         End Try
     End Sub
