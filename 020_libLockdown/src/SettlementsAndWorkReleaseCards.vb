@@ -53,10 +53,11 @@ Partial Public Class FinancialEntity
 
     ''' <summary>
     ''' Records the receipt of a settlement (by its check number, 0 for ACH) of Amount dollars as a
-    ''' SettlementReceipt child of the settlement, into the account the settlement was sent to.
-    ''' Returns the receipt's transaction ID.
+    ''' SettlementReceipt child of the settlement, into the account the settlement was sent to; an
+    ''' empty Amount (the receive dialog's) is the settlement's own amount. Returns the receipt's
+    ''' transaction ID.
     ''' </summary>
-    Public Shared Function ReceiveSettlement(ByVal CheckNumber As Long, ByVal Amount As Decimal, ByVal SettlementTransactionID As Long) As Long
+    Public Shared Function ReceiveSettlement(ByVal CheckNumber As Long, ByVal Amount As Object, ByVal SettlementTransactionID As Long) As Long
         Dim Settlements As New TransactionList
         Settlements.DBFind(True, TransactionList.DBFindEnum.TransactionByID, SettlementTransactionID)
         If Settlements.Count = 0 Then Throw New Exception("Unable to find settlement " & SettlementTransactionID & ".")
@@ -65,7 +66,7 @@ Partial Public Class FinancialEntity
             .Type = Transaction.TransactionType.SettlementReceipt
             .PrimaryEntityID = Settlements(0).PrimaryEntityID
             .ParentTransactionID = SettlementTransactionID
-            .WriteAmount = CLng(Amount * 100)
+            .WriteAmount = If(CStr(Amount) = "", Settlements(0).WriteAmount, CLng(CDec(Amount) * 100))
             .CheckNumber = CheckNumber
             .BankAccountID = Settlements(0).BankAccountID
             .CommentOrig = "Settlement receipt"

@@ -32,6 +32,21 @@ Public Class SettlementScreenTests
                 Assert.True(Row IsNot Nothing AndAlso Not Row.Hidden, Entry)
                 Window.MainForm.DisplayStack.CloseScreen()
             Next
+
+            ' Received by its check number through the receive dialog: the settlement's amount.
+            Dim Messages As New List(Of String)
+            Window.OnDialog = ResidentBillingScreenTests.SaveDialog(Of frmReceiveSettlementCheck)(Sub(f) MainWindowTests.Find(Of Control)(f, "txtCheckNumber").Text = "5001", Messages)
+            Window.Watch(Sub()
+                             ReportScreenTests.ClickMenu(Window.MainForm, "Receive Settlement")
+                             Dim Screen As Control = Window.TopScreen()
+                             Dim Grid As UltraGrid = MainWindowTests.Find(Of UltraGrid)(Screen, "gridTransactions")
+                             Grid.Rows.Cast(Of UltraGridRow).Single(Function(r) CLng(r.Cells("TransactionID").Value) = SettlementID).Selected = True
+                             MainWindowTests.Find(Of Button)(Screen, "cmdSave").PerformClick()
+                         End Sub)
+            Assert.Contains("Settlement Received.", Messages)
+            Dim Receipts As New TransactionList
+            Receipts.DBFind(True, TransactionList.DBFindEnum.ChildTransactions, SettlementID)
+            Assert.Equal(2000, Receipts.Cast(Of Transaction).Single(Function(t) t.Type = Transaction.TransactionType.SettlementReceipt).WriteAmount)
         Finally
             Window.Close()
         End Try
