@@ -923,11 +923,17 @@ Partial Module modReports
         ShowTitled(Destination, Report, "Work Sign-outs", Resident.DisplayNameID & vbCrLf & TransactionSubtitle(StartDate, EndDate))
     End Sub
 
-    ''' <summary>The deposits and disbursements of a resident's pre-booking credit.</summary>
+    ''' <summary>
+    ''' The deposits and disbursements of a resident's pre-booking credit: the pre-booking that the
+    ''' selected transaction (one of its receipts) belongs to.
+    ''' </summary>
     Public Sub RunPreBookingDetailsReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal PreBooking As Transaction, ByVal Resident As FinancialEntity)
+        Dim Details As New PreBookingDetailList
+        Details.DBFind(True, PreBookingDetailList.DBFindEnum.ByTransactionID, PreBooking.TransactionID)
+        Dim PreBookingID As Object = If(Details.Count > 0, Details.Item(0).PreBookingID, 0)
         Dim Transactions As New TransactionList
-        Transactions.DBFind(True, TransactionList.DBFindEnum.ReceiptsByPreBookingID, PreBooking.TransactionID)
-        Transactions.DBFind(False, TransactionList.DBFindEnum.DisbursementsByPreBookingID, PreBooking.TransactionID)
+        Transactions.DBFind(True, TransactionList.DBFindEnum.ReceiptsByPreBookingID, PreBookingID)
+        Transactions.DBFind(False, TransactionList.DBFindEnum.DisbursementsByPreBookingID, PreBookingID)
         ShowTitled(Destination, New rptPreBookingTransactions With {.Transactions = Transactions}, "Pre-Booking Details", Resident.DisplayNameID)
     End Sub
 
