@@ -276,12 +276,15 @@ Public Class RestrictionCheck
 #Region "Prices"
     ''' <summary>
     ''' The prices the resident buys at: those of his customer site's price list (of the vending
-    ''' machine's when one is given), less the products his restrictions allow none of.
+    ''' machine's when one is given), less the products his restrictions allow none of. With
+    ''' neither given he orders on site, at the onsite customer's prices (those GetCustomerPrices
+    ''' gives an order of no customer site).
     ''' </summary>
     Public Function RestrictionPrices(ByVal Resident As FinancialEntity, ByVal IsIndigent As Boolean, ByVal CustomerSite As FinancialEntity, ByVal VendMachine As VendingMachine) As ProductPriceList
         Me.Resident = Resident
         Dim prices As New ProductPriceList
         Dim priceListID As Integer = 0
+        If VendMachine Is Nothing AndAlso CustomerSite Is Nothing Then CustomerSite = Globals.GlobalSettings.OnsiteCustomer
         If VendMachine IsNot Nothing Then
             priceListID = VendMachine.PriceListID
         ElseIf CustomerSite IsNot Nothing Then

@@ -821,7 +821,8 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             If v Is Nothing Then Return
             v.HeaderText = Header.Caption
             v.Visible = Not _hidden
-            If _width > 0 Then v.Width = _width
+            ' The view refuses a width under its minimum, which Infragistics takes.
+            If _width > 0 Then v.Width = Math.Max(_width, v.MinimumWidth)
             If MinWidth > 0 Then v.MinimumWidth = Math.Min(MinWidth, 65535)
             Dim grid As UltraGrid = TryCast(v.DataGridView, UltraGrid)
             v.ReadOnly = (_activation <> Activation.AllowEdit) OrElse (grid IsNot Nothing AndAlso grid.DisplayLayout.Override.AllowUpdate = DefaultableBoolean.False AndAlso _style <> ColumnStyle.Button)

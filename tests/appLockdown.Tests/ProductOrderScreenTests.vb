@@ -40,7 +40,7 @@ Public Class ProductOrderScreenTests
     ''' price list of its own, and the commissary fund selling from it and from the inventory
     ''' location the Products screen stocks.
     ''' </summary>
-    Private Shared Sub SetUpCommissary()
+    Friend Shared Sub SetUpCommissary()
         Dim Locations As New FinancialEntityList
         Locations.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory)
         Dim Location As FinancialEntity
