@@ -1642,6 +1642,17 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             RebindIfPending()
         End Sub
 
+        Private _hidingCurrentRow As Boolean
+        Public Overrides Property BindingContext As BindingContext
+            Get
+                If _hidingCurrentRow Then Return Nothing
+                Return MyBase.BindingContext
+            End Get
+            Set(value As BindingContext)
+                MyBase.BindingContext = value
+            End Set
+        End Property
+
         ''' <summary>Hides or shows a row; the current row is moved off first, as the view requires.</summary>
         Friend Sub SetRowHidden(r As DataGridViewRow, hidden As Boolean)
             If r.Visible = Not hidden Then Return
@@ -1663,11 +1674,14 @@ Namespace Global.Infragistics.Win.UltraWinGrid
                     If CurrentCell IsNot Nothing AndAlso CurrentCell.RowIndex = r.Index Then CurrentCell = Nothing
                     r.Visible = False
                 Else
-                    cm.SuspendBinding()
+                    ' No other row is shown: the view refuses to hide the row its binding's
+                    ' position is on, and reads that position through BindingContext, which is
+                    ' Nothing while the row is hidden.
+                    _hidingCurrentRow = True
                     Try
                         r.Visible = False
                     Finally
-                        cm.ResumeBinding()
+                        _hidingCurrentRow = False
                     End Try
                 End If
             Else

@@ -56,4 +56,42 @@ Public Class WorkerPayScreenTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The job assignment kiosk (-JOBASSIGNKIOSK) opens on the day's assignments of its station
+    ''' with none shown until a job is scanned: every row is hidden, the current one too.
+    ''' </summary>
+    <Fact>
+    Public Sub TheJobAssignmentKioskOpensWithTheDaysAssignmentsHidden()
+        Dim Facility As Integer = Globals.GlobalSettings.CurrentFacility.FacilityID
+        Dim Worker As FinancialEntity = OpenSite.OpenEntity("JAK" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 0)
+        Dim Job As ResidentWorkerJob = New ResidentWorkerJobList().NewResidentWorkerJob
+        Job.Name = "KITCHEN"
+        Job.IsActive = True
+        Job.FacilityID = Facility
+        Job.DBNew()
+        Dim Grade As JobPayGrade = New JobPayGradesList().NewJobPayGrades
+        Grade.JobID = Job.ResidentWorkerJobID
+        Grade.Name = "COOK"
+        Grade.IsActive = True
+        Grade.DBNew()
+        Dim Assignment As JobAssignment = Worker.CreateJobAssignment(Job, Grade, Facility)
+        Assignment.DBNew(Nothing)
+
+        Dim Kiosk As New frmJobAssignmentKioskMain
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Window.OnDialog = ReportScreenTests.Record(Seen)
+        Try
+            Window.Watch(AddressOf Kiosk.Show)
+            Assert.Empty(Seen)
+            Dim Grid As UltraGrid = MainWindowTests.Find(Of UltraGrid)(Kiosk, "gridJobs")
+            Dim Rows As List(Of UltraGridRow) = Enumerable.Range(0, Grid.Rows.Count).Select(Function(i) Grid.Rows(i)).ToList
+            Assert.Contains(Rows, Function(r) CInt(r.Cells("JobAssignmentID").Value) = Assignment.JobAssignmentID)
+            Assert.All(Rows, Sub(r) Assert.True(r.Hidden))
+        Finally
+            Kiosk.Dispose()
+            Window.Close()
+        End Try
+    End Sub
+
 End Class
