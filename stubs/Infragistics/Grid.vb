@@ -1433,9 +1433,17 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             End Try
             RaiseEvent InitializeLayout(Me, New InitializeLayoutEventArgs(DisplayLayout))
             ApplyOverride()
-            For Each col As UltraGridColumn In DisplayLayout.Bands(0).Columns
-                If col.SortIndicator = SortIndicator.Ascending OrElse col.SortIndicator = SortIndicator.Descending Then SortBy(col, col.SortIndicator)
-            Next
+            ' The view selects the row it makes current when it binds or sorts; Infragistics
+            ' selects no row until one is clicked or set, and raises no AfterSelectChange for it.
+            _binding = True
+            Try
+                For Each col As UltraGridColumn In DisplayLayout.Bands(0).Columns
+                    If col.SortIndicator = SortIndicator.Ascending OrElse col.SortIndicator = SortIndicator.Descending Then SortBy(col, col.SortIndicator)
+                Next
+                ClearSelection()
+            Finally
+                _binding = False
+            End Try
             InitializeAllRows(False)
         End Sub
 

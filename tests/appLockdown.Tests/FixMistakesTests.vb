@@ -17,6 +17,8 @@ Public Class FixMistakesTests
         Dim Fund As FinancialEntity = OpenSite.OpenEntity("FND" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.SiteFund, 0)
         Dim Resident As FinancialEntity = OpenSite.OpenEntity("FIX" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 1000)
         Dim BillID As Long = Resident.BillInternal(Nothing, Fund, 300, "Commissary", Transaction.BillTypeEnum.SalesFees, CInt(OpenSite.Bank.BankAccountID), 0, Date.Now, Date.Now)
+        ' A later bill: its row is the list's first, the one the grid makes current.
+        Dim LaterID As Long = Resident.BillInternal(Nothing, Fund, 200, "Haircut", Transaction.BillTypeEnum.SalesFees, CInt(OpenSite.Bank.BankAccountID), 0, Date.Now, Date.Now)
         ' An account opened after the bill: unticked, its row no longer stands before the bill's.
         OpenSite.OpenEntity("OPN" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.SiteFund, 0)
         Dim Window As New ScreenEntries
@@ -31,7 +33,7 @@ Public Class FixMistakesTests
             Dim Rows As List(Of UltraGridRow) = Grid.Rows.Cast(Of UltraGridRow).ToList
             Assert.DoesNotContain(Rows, Function(r) CInt(r.Cells("Type").Value) = Transaction.TransactionType.OpenEntity)
 
-            ' The bill's row chosen and fixed: that bill is voided and the resident has the $3.00 back.
+            ' The bill's row chosen and fixed: that bill alone is voided and the resident has the $3.00 back.
             Rows.Single(Function(r) CLng(r.Cells("TransactionID").Value) = BillID).Selected = True
             Window.Watch(Sub() MainWindowTests.Find(Of Button)(List, "cmdFix").PerformClick())
             Dim Fix As ucFixTransaction = DirectCast(Window.TopScreen(), ucFixTransaction)
@@ -41,7 +43,9 @@ Public Class FixMistakesTests
             Dim Bill As New TransactionList
             Bill.DBFind(True, TransactionList.DBFindEnum.TransactionByID, BillID)
             Assert.True(Bill(0).IsVoided)
-            Assert.Equal(1000, Resident.GetPrimaryAccountBalance(OpenSite.Bank.BankAccountID))
+            Bill.DBFind(True, TransactionList.DBFindEnum.TransactionByID, LaterID)
+            Assert.False(Bill(0).IsVoided)
+            Assert.Equal(800, Resident.GetPrimaryAccountBalance(OpenSite.Bank.BankAccountID))
         Finally
             Window.Close()
         End Try
