@@ -2229,6 +2229,8 @@ Partial Public Class ucInmate
                     End If
                     UpdateReleaseDisplay()
                     UcInmateStatus1.UpdateDisplay()
+                    ' The open transaction list shows what the task posted, as the balance does.
+                    If UltraTabControl1.SelectedTab.Key = "Transactions" Then UcTransactionList1.Start()
                     If Globals.GlobalSettings.UserOptions.SetFocusToResidentSearchAfterTransaction Then UcAccountFind1.Focus()
                 End If
 

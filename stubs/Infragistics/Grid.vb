@@ -1650,6 +1650,12 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             RebindIfPending()
         End Sub
 
+        ''' <summary>The view clears its selection as it is disposed: no AfterSelectChange for that.</summary>
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            _binding = True
+            MyBase.Dispose(disposing)
+        End Sub
+
         Private _hidingCurrentRow As Boolean
         Public Overrides Property BindingContext As BindingContext
             Get

@@ -1,10 +1,11 @@
 Imports System.Reflection
 Imports Infragistics.Win.UltraWinExplorerBar
 Imports Infragistics.Win.UltraWinGrid
+Imports Infragistics.Win.UltraWinTabControl
 
 ''' <summary>
 ''' A resident's money through the screens: made on the resident account screen, paid in through
-''' Receive Money and billed through Billing, with the balance the screen shows; a bill over the
+''' Receive Money and billed through Billing, with the balance and transactions the screen shows; a bill over the
 ''' balance refused by the billing dialog, and a bill voided on the Fix Mistakes screen.
 ''' </summary>
 <Collection("Program")>
@@ -33,6 +34,9 @@ Public Class ResidentBillingScreenTests
             Dim Resident As FinancialEntity = Screen.Inmate
             Assert.True(Resident.EntityID > 0, "the resident was not saved")
             Assert.Equal(ID, Resident.ResidentIDString)
+            ' The Transactions tab stays open while money is received and billed.
+            Dim Tabs As UltraTabControl = MainWindowTests.Find(Of UltraTabControl)(Screen, "UltraTabControl1")
+            Tabs.SelectedTab = Tabs.Tabs("Transactions")
 
             ' $25.00 received through Receive Money, as the resident screen test does.
             Window.OnDialog = SaveDialog(Of frmAdd)(Sub(f)
@@ -48,6 +52,9 @@ Public Class ResidentBillingScreenTests
 
             Assert.Equal(2000, Resident.GetPrimaryAccountBalance(OpenSite.Bank.BankAccountID))
             Assert.Matches("^Balance: \D?20\.00$", MainWindowTests.Find(Of Control)(Screen, "lblBalance").Text)
+            ' Its transaction list shows the intake, the receipt and the bill.
+            Dim List As UltraGrid = MainWindowTests.Find(Of UltraGrid)(MainWindowTests.Find(Of ucTransactionList)(Screen, "UcTransactionList1"), "gridTransactions")
+            Assert.Equal({1000L, 1500L, 2500L}, Enumerable.Range(0, List.Rows.Count).Select(Function(i) CLng(List.Rows(i).Cells("WriteAmount").Value)).OrderBy(Function(a) a))
         Finally
             Window.Close()
         End Try
