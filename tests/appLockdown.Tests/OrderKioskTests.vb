@@ -11,9 +11,9 @@ Public Class OrderKioskTests
     End Sub
 
     ''' <summary>A product stocked at the kiosk's inventory location, sold at the price on the list.</summary>
-    Private Shared Function Stocked(ByVal Name As String, ByVal Prices As PriceList, ByVal Price As Integer) As Product
+    Private Shared Function Stocked(ByVal Name As String, ByVal Code As Integer, ByVal Prices As PriceList, ByVal Price As Integer) As Product
         Dim p As Product = New ProductList().NewProduct
-        p.OrderCode = New Random().Next(10000, 99999)
+        p.OrderCode = Code
         p.ShortDescription = Name
         p.GroupID = 2
         p.IsActive = True
@@ -40,7 +40,8 @@ Public Class OrderKioskTests
         ProductOrderScreenTests.SetUpCommissary()
         Globals.GlobalSettings.LoadInventoryLocations()
         Dim Prices As PriceList = Globals.GlobalSettings.OnsiteCustomer.GetPricelist
-        Dim Soap As Product = Stocked("SOAP", Prices, 125), Comb As Product = Stocked("COMB", Prices, 60)
+        Dim Code As Integer = New Random().Next(1000, 4000)
+        Dim Soap As Product = Stocked("SOAP", Code, Prices, 125), Comb As Product = Stocked("COMB", Code + 1, Prices, 60)
         Globals.GlobalSettings.LoadSiteProducts()
         Globals.GlobalSettings.LoadCustomerSites()
         Dim Resident As FinancialEntity = OpenSite.OpenEntity("KSK" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 2000)

@@ -41,6 +41,7 @@ Public Class ProductOrderScreenTests
     ''' location the Products screen stocks.
     ''' </summary>
     Friend Shared Sub SetUpCommissary()
+        Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 4)
         Dim Locations As New FinancialEntityList
         Locations.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory)
         Dim Location As FinancialEntity
@@ -51,17 +52,17 @@ Public Class ProductOrderScreenTests
             Location.OpenEntity(Globals.GlobalSettings.Database, 0L, Transaction.AddTypeEnum.Normal, "", False, Now, Now, "", 0L, 0L, False)
         End If
         Dim Prices As New PriceList
-        Prices.Name = "Onsite Store"
+        Prices.Name = "Onsite Store " & Tag
         Prices.MarkupMethod = PriceList.MarkupMethodEnum.Manual
         Prices.IsActive = True
         Prices.DBNew()
-        Dim Site As FinancialEntity = NewEntity("Onsite Store", FinancialEntity.EntityGroupEnum.CustomerSite)
+        Dim Site As FinancialEntity = NewEntity("Onsite Store " & Tag, FinancialEntity.EntityGroupEnum.CustomerSite)
         Site.OpenEntity(Globals.GlobalSettings.Database, 0L, Transaction.AddTypeEnum.Normal, "", False, Now, Now, "", 0L, 0L, False)
         Dim Detail As New CustomerDetail
         Detail.EntityID = Site.EntityID
         Detail.PriceListID = Prices.PriceListID
         Detail.DBNew()
-        Dim Fund As FinancialEntity = NewEntity("Store Fund", FinancialEntity.EntityGroupEnum.SiteFund)
+        Dim Fund As FinancialEntity = NewEntity("Store Fund " & Tag, FinancialEntity.EntityGroupEnum.SiteFund)
         Fund.CustomerID = Site.EntityID
         Fund.InventoryID = Location.EntityID
         Fund.OpenEntity(Globals.GlobalSettings.Database, 0L, Transaction.AddTypeEnum.Normal, "", False, Now, Now, "", 0L, 0L, False)
