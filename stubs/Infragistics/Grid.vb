@@ -821,6 +821,7 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             If v Is Nothing Then Return
             v.HeaderText = Header.Caption
             v.Visible = Not _hidden
+            ' The view refuses a width under its minimum, which Infragistics takes.
             If MinWidth > 0 Then v.MinimumWidth = Math.Max(2, Math.Min(MinWidth, 65535))
             If _width > 0 Then v.Width = Math.Max(_width, v.MinimumWidth)
             Dim grid As UltraGrid = TryCast(v.DataGridView, UltraGrid)
@@ -1432,9 +1433,17 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             End Try
             RaiseEvent InitializeLayout(Me, New InitializeLayoutEventArgs(DisplayLayout))
             ApplyOverride()
-            For Each col As UltraGridColumn In DisplayLayout.Bands(0).Columns
-                If col.SortIndicator = SortIndicator.Ascending OrElse col.SortIndicator = SortIndicator.Descending Then SortBy(col, col.SortIndicator)
-            Next
+            ' The view selects the row it makes current when it binds or sorts; Infragistics
+            ' selects no row until one is clicked or set, and raises no AfterSelectChange for it.
+            _binding = True
+            Try
+                For Each col As UltraGridColumn In DisplayLayout.Bands(0).Columns
+                    If col.SortIndicator = SortIndicator.Ascending OrElse col.SortIndicator = SortIndicator.Descending Then SortBy(col, col.SortIndicator)
+                Next
+                ClearSelection()
+            Finally
+                _binding = False
+            End Try
             InitializeAllRows(False)
         End Sub
 
@@ -1641,6 +1650,23 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             RebindIfPending()
         End Sub
 
+        ''' <summary>The view clears its selection as it is disposed: no AfterSelectChange for that.</summary>
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            _binding = True
+            MyBase.Dispose(disposing)
+        End Sub
+
+        Private _hidingCurrentRow As Boolean
+        Public Overrides Property BindingContext As BindingContext
+            Get
+                If _hidingCurrentRow Then Return Nothing
+                Return MyBase.BindingContext
+            End Get
+            Set(value As BindingContext)
+                MyBase.BindingContext = value
+            End Set
+        End Property
+
         ''' <summary>Hides or shows a row; the current row is moved off first, as the view requires.</summary>
         Friend Sub SetRowHidden(r As DataGridViewRow, hidden As Boolean)
             If r.Visible = Not hidden Then Return
@@ -1662,11 +1688,14 @@ Namespace Global.Infragistics.Win.UltraWinGrid
                     If CurrentCell IsNot Nothing AndAlso CurrentCell.RowIndex = r.Index Then CurrentCell = Nothing
                     r.Visible = False
                 Else
-                    cm.SuspendBinding()
+                    ' No other row is shown: the view refuses to hide the row its binding's
+                    ' position is on, and reads that position through BindingContext, which is
+                    ' Nothing while the row is hidden.
+                    _hidingCurrentRow = True
                     Try
                         r.Visible = False
                     Finally
-                        cm.ResumeBinding()
+                        _hidingCurrentRow = False
                     End Try
                 End If
             Else
