@@ -98,6 +98,7 @@ Module modTest
 										_Preorder.CheckRestrictions = False
 										_Preorder.OrderEntityID = CInt(_Resident.EntityID)
 										_Preorder.SaleEntityID = CInt(_SaleEntity.EntityID)
+										_Preorder.SetQuantity(_Resident, CInt(QuantityInt), Nothing, Nothing)
 									End If
 
 								End If
@@ -136,7 +137,7 @@ Module modTest
 					_SavePreorder.OrderEntityID = _Preorder.OrderEntityID
 					_SavePreorder.ProductID = _Preorder.ProductID
 					_SavePreorder.SaleEntityID = _Preorder.SaleEntityID
-					QuantityInt = _Preorder.Quantity
+					_SavePreorder.SetQuantity(_Resident, _Preorder.Quantity, _Resident.GetResidentPrices().Find(ProductPriceList.FindEnum.ByProductID, _Preorder.ProductID), CType(Globals.GlobalSettings.InventoryProducts(CLng(_SaleEntity.InventoryID)), InventoryProductList).Find(InventoryProductList.FindEnum.ByProductID, _Preorder.ProductID), _SaleEntity.EntityID)
 					_SavePreorder.DBNew(Nothing)
 				Catch ex As Exception
 				End Try

@@ -13,21 +13,20 @@ Public Class OmrScanTests
     End Sub
 
     ''' <summary>
-    ''' A resident with a numeric ID, a product of a free order code and the sale fund, all new (the
-    ''' fund's name, which the site helper also gives as its ID, holds no digits).
+    ''' A resident with a numeric ID and a product of a free order code, stocked and priced on the
+    ''' onsite customer's list of the commissary fund the scan sells from.
     ''' </summary>
     Private Shared Function NewResidentAndProduct(ByRef Product As Product) As FinancialEntity
-        Dim Id As String = New Random().Next(100000, 999999).ToString
-        Dim Resident As FinancialEntity = OpenSite.OpenEntity("OMR" & Id, FinancialEntity.EntityGroupEnum.Resident, 2000)
-        Product = New Product
-        Product.ShortDescription = "SCAN SOAP"
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("OMR" & New Random().Next(100000, 999999).ToString, FinancialEntity.EntityGroupEnum.Resident, 2000)
+        ProductOrderScreenTests.SetUpCommissary()
+        Globals.GlobalSettings.LoadInventoryLocations()
+        Dim Code As Integer
         Do
-            Product.OrderCode = New Random().Next(7000, 7999)
-        Loop Until Globals.GlobalSettings.SiteProducts.Find(ProductList.FindEnum.ByOrderCode, Product.OrderCode.ToString) Is Nothing
-        Product.IsActive = True
-        Product.DBNew()
+            Code = New Random().Next(7000, 7999)
+        Loop Until Globals.GlobalSettings.SiteProducts.Find(ProductList.FindEnum.ByOrderCode, Code.ToString) Is Nothing
+        Product = OrderKioskTests.Stocked("SCAN SOAP", Code, Globals.GlobalSettings.OnsiteCustomer.GetPricelist, 100)
         Globals.GlobalSettings.LoadSiteProducts()
-        Globals.GlobalSettings.UserOptions.DefaultSaleEntityID = OpenSite.OpenEntity("OMRFUND" & String.Concat(Id.Select(Function(c) ChrW(AscW(c) + 17))), FinancialEntity.EntityGroupEnum.SiteFund, 0).EntityID
+        Globals.GlobalSettings.LoadInventoryLocations()
         Return Resident
     End Function
 
@@ -45,7 +44,7 @@ Public Class OmrScanTests
 
     <Fact>
     Public Sub TestScanReplaysTheScanFileIntoTheResidentsOrder()
-        Dim SavedFund As Long = Globals.GlobalSettings.UserOptions.DefaultSaleEntityID
+        Dim SavedFund As Long = Globals.GlobalSettings.UserOptions.DefaultSaleEntityID, SavedCustomer As Long = Globals.GlobalSettings.UserOptions.OnsiteCustomerID
         Dim DriveC As String = Path.Combine(Environment.CurrentDirectory, "C:")
         Dim MadeDriveC As Boolean = Not Directory.Exists(DriveC)
         Dim Window As ScreenEntries = Nothing
@@ -62,6 +61,8 @@ Public Class OmrScanTests
         Finally
             If Window IsNot Nothing Then Window.Close()
             Globals.GlobalSettings.UserOptions.DefaultSaleEntityID = SavedFund
+            Globals.GlobalSettings.UserOptions.OnsiteCustomerID = SavedCustomer
+            Globals.GlobalSettings.LoadCustomerSites()
             File.Delete(Path.Combine(DriveC, "ScanTest.txt"))
             If MadeDriveC AndAlso Not Directory.EnumerateFileSystemEntries(DriveC).Any Then Directory.Delete(DriveC)
         End Try
@@ -69,7 +70,7 @@ Public Class OmrScanTests
 
     <Fact>
     Public Sub ScanOnTheOrdersScreenMakesTheOrdersOfTheSheetsInTheScanner()
-        Dim SavedFund As Long = Globals.GlobalSettings.UserOptions.DefaultSaleEntityID
+        Dim SavedFund As Long = Globals.GlobalSettings.UserOptions.DefaultSaleEntityID, SavedCustomer As Long = Globals.GlobalSettings.UserOptions.OnsiteCustomerID
         Dim SavedConfigured As Boolean = Globals.GlobalSettings.UserOptions.ScannerConfigured
         Dim SharedFolder As String = Globals.GlobalSettings.StationConfig.SharedFolder
         ' The scanning application's file, which the scan copies to the shared folder when absent.
@@ -99,11 +100,14 @@ Public Class OmrScanTests
             Dim Made As PreorderList = Orders(Resident)
             Assert.Equal(1, Made.Count)
             Assert.Equal(Product.ProductID, Made(0).ProductID)
+            Assert.Equal(2, Made(0).Quantity)
         Finally
             If Window IsNot Nothing Then Window.Close()
             modScan.myScanMgr = Nothing
             Globals.GlobalSettings.UserOptions.ScannerConfigured = SavedConfigured
             Globals.GlobalSettings.UserOptions.DefaultSaleEntityID = SavedFund
+            Globals.GlobalSettings.UserOptions.OnsiteCustomerID = SavedCustomer
+            Globals.GlobalSettings.LoadCustomerSites()
             File.Delete(Path.Combine(SharedFolder, "ScannerHopper.txt"))
             If MadeApplication Then File.Delete(Application)
         End Try

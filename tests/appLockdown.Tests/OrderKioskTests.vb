@@ -11,7 +11,7 @@ Public Class OrderKioskTests
     End Sub
 
     ''' <summary>A product stocked at the kiosk's inventory location, sold at the price on the list.</summary>
-    Private Shared Function Stocked(ByVal Name As String, ByVal Code As Integer, ByVal Prices As PriceList, ByVal Price As Integer) As Product
+    Friend Shared Function Stocked(ByVal Name As String, ByVal Code As Integer, ByVal Prices As PriceList, ByVal Price As Integer) As Product
         Dim p As Product = New ProductList().NewProduct
         p.OrderCode = Code
         p.ShortDescription = Name
