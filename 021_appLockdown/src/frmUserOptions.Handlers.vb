@@ -148,7 +148,7 @@ Partial Public Class frmUserOptions
         chkEdovoAlternateRefund.Enabled = chkEnableEdovoDebitInterface.Checked
     End Sub
 
-    Private Sub chkEnablePhoneTimePurchasing_CheckedChanged(sender As Object, e As EventArgs) Handles chkEnablePhoneTimePurchasing.CheckedChanged
+    Private Sub chkEnablePhoneTimePurchasing_CheckedChanged(sender As Object, e As EventArgs) Handles chkEnablePhoneTimePurchasing.CheckedChanged, chkEnablePhoneTimePurchasing.Click
         ddlACHPhoneTimeFund.Enabled = chkEnablePhoneTimePurchasing.Checked
         chkEnablePhoneTimeRefunds.Enabled = chkEnablePhoneTimePurchasing.Checked
     End Sub
@@ -247,6 +247,28 @@ Partial Public Class frmUserOptions
         chkUseReceiptPrinterImmediateOnsitePrinting.Enabled = chkUseReceiptPrinterImmediateOnsitePrinting.Checked OrElse format = InventoryReceiptFormats.InventoryReceiptTypes.EpsonDotMatrix
     End Sub
 
+    ''' <summary>The basic information menu lists the resident's debt, bonds, visits and holds (Load and Save keep them together).</summary>
+    Private Sub chkPhoneBasicInformationMenu_CheckedChanged(sender As Object, e As EventArgs) Handles chkPhoneBasicInformationMenu.CheckedChanged
+        For Each c As Control In New Control() {chkPhoneListResidentDebt, chkPhoneOnlyBondsOnTransList, chkInmateVisitationInformation, chkIncludeHoldReasons}
+            c.Enabled = chkPhoneBasicInformationMenu.Checked
+        Next
+    End Sub
+
+    ''' <summary>The Lattice PIN formats shape the APIN only; a DOCID export sends the ID as it is.</summary>
+    Private Sub cmbLatticeExportID_SelectionChanged(sender As Object, e As EventArgs) Handles cmbLatticeExportID.SelectionChanged
+        Dim apin As Boolean = cmbLatticeExportID.SelectedItem IsNot Nothing AndAlso CInt(cmbLatticeExportID.SelectedItem.DataValue) = LatticeDebitTimeIO.IdFields.APIN
+        For Each c As Control In New Control() {chkLatticeCPCPINs, chkTALSALIAExcludeBirthdate, chkLatticeDOBSSNPins, chkLatticeDOBSSNPinsV2, chkLatticeSSNAPIN}
+            c.Enabled = apin
+        Next
+    End Sub
+
+    ''' <summary>The automatic drive mapping maps the shared folder, so it is set only where shared folders are allowed.</summary>
+    Private Sub chkAllowSharedFolders_Click(sender As Object, e As EventArgs) Handles chkAllowSharedFolders.Click
+        For Each c As Control In New Control() {chkAutoDriveMapping, txtAutoDriveMappingPath, txtAutoDriveMappingUser, txtAutoDriveMappingPassword}
+            c.Enabled = chkAllowSharedFolders.Checked
+        Next
+    End Sub
+
     Private Sub txtCCFeePercent_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtCCFeePercent.KeyPress
         e.Handled = Not (Char.IsDigit(e.KeyChar) OrElse Char.IsControl(e.KeyChar) OrElse (e.KeyChar = "."c AndAlso Not txtCCFeePercent.Text.Contains(".")))
     End Sub
@@ -309,6 +331,19 @@ Partial Public Class frmUserOptions
         Using frm As New frmCheckExport
             frm.ShowDialog(Me)
         End Using
+    End Sub
+
+    ''' <summary>Runs the daily events now, as F4 on the main window does, and shows what they did.</summary>
+    Private Sub cmdDailyEvents_Click(sender As Object, e As EventArgs) Handles cmdDailyEvents.Click
+        Dim Results As String = New DailyMaintence().Start(False)
+        MsgBox(If(String.IsNullOrEmpty(Results), "The daily events have run for today.", Results))
+    End Sub
+
+    ''' <summary>Moves the debt export from TRIP to SDC; the SDC settings open with it and Save stores it.</summary>
+    Private Sub lblTripToSDC_Click(sender As Object, e As EventArgs) Handles lblTripToSDC.Click
+        For Each item As Infragistics.Win.ValueListItem In cmbDebtTransferFormat.Items
+            If CInt(item.DataValue) = DebtExportFormat.SDC Then cmbDebtTransferFormat.SelectedItem = item
+        Next
     End Sub
 
     ''' <summary>Each Edit link unlocks the field it names; Save stores the dates only when unlocked.</summary>

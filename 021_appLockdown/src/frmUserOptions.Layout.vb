@@ -535,6 +535,7 @@ lblMinimumDebt
 ucMinDebt
 lblPortageDebtExportDaysSinceRelease
 lblTRIPDebtExportDays
+lblTripToSDC
 chkTRIPDebtLetter
 cmdTRIPDebtLetter
 txtTRIPDebtLetter

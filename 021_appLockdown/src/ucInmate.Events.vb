@@ -157,6 +157,15 @@ Partial Public Class ucInmate
         LoadContact()
     End Sub
 
+    ''' <summary>The Export link exports the selected debt transfer, as the task bar's Export Debt does.</summary>
+    Private Sub lblDebtExport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDebtExport.Click
+        UltraExplorerBar1_ItemClick(UltraExplorerBar1, New Infragistics.Win.UltraWinExplorerBar.ItemEventArgs(New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem With {.Key = "ExportDebt"}))
+    End Sub
+
+    Private Sub chkSavings_CheckedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkSavings.CheckedValueChanged
+        UpdateSavingsDisplay()
+    End Sub
+
     Private Sub picSearch_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picSearch.Click
         UcAccountFind1.ActivateSearchOptionMenu()
     End Sub
