@@ -42,6 +42,22 @@ Public Class UserOptionsHandlerTests
                         Assert.Equal(Switch, Box("chkAutoCloseBookingKioskDrawers").Enabled)
                         Assert.Equal(Switch, Box("chkAutoCloseATMCashDrawers").Enabled)
                     Next
+
+                    ' The basic information menu governs its entries; the Lattice PIN formats apply to APIN exports only;
+                    ' Trip To SDC moves the debt export to SDC, which opens the SDC settings.
+                    For Each Switch As Boolean In {True, False}
+                        Box("chkPhoneBasicInformationMenu").Checked = Switch
+                        Assert.Equal(Switch, Box("chkPhoneListResidentDebt").Enabled)
+                    Next
+                    Dim Lattice As Infragistics.Win.UltraWinEditors.UltraComboEditor = DirectCast(Find("cmbLatticeExportID"), Infragistics.Win.UltraWinEditors.UltraComboEditor)
+                    For Each Index As Integer In {1, 0}
+                        Lattice.SelectedIndex = Index
+                        Assert.Equal(Index = 0, Box("chkLatticeSSNAPIN").Enabled)
+                    Next
+                    Dim Link As Control = Find("lblTripToSDC")
+                    Assert.Equal("UltraTabPageControl8", Link.Parent.Name)
+                    Link.GetType().GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Link, {EventArgs.Empty})
+                    Assert.True(Find("ucMinDebt").Enabled)
                 End Sub))
         Finally
             OptionsScreensTests.CloseMainWindow(MainForm)
