@@ -269,6 +269,52 @@ Partial Public Class frmUserOptions
         Next
     End Sub
 
+    ''' <summary>Tax by subtotal and commissary collection exclude each other, as collecting commissary disables tax by subtotal.</summary>
+    Private Sub chkResidentTaxBySubtotal_CheckStateChanged(sender As Object, e As EventArgs) Handles chkResidentTaxBySubtotal.CheckStateChanged
+        chkCollectCommissary.Enabled = Not chkResidentTaxBySubtotal.Checked
+    End Sub
+
+    ''' <summary>The collection report prints the location in the SSN column, so the location choice waits while SSNs are shown.</summary>
+    Private Sub chkShowSSNBilling_CheckStateChanged(sender As Object, e As EventArgs) Handles chkShowSSNBilling.CheckStateChanged
+        chkShowLocationCollectionReport.Enabled = Not chkShowSSNBilling.Checked
+    End Sub
+
+    ''' <summary>The cashless import settings are read by the cashless product imports only.</summary>
+    Private Sub cmbExportFormat_SelectionChanged(sender As Object, e As EventArgs) Handles cmbExportFormat.SelectionChanged
+        Dim format As Object = If(cmbExportFormat.SelectedItem Is Nothing, Nothing, cmbExportFormat.SelectedItem.DataValue)
+        lblConfigureCashlessProductImport.Enabled = format IsNot Nothing AndAlso (CInt(format) = TFOrderIO.OrderFormatEnum.CASHLESS OrElse CInt(format) = TFOrderIO.OrderFormatEnum.CashlessDrIS_DEF)
+    End Sub
+
+    ''' <summary>Version 2 encryption needs the site's access token of 32 characters or more; without it the token dialog opens.</summary>
+    Private Sub chkEncryptPhoneConnectorTrafficV2_CheckedChanged(sender As Object, e As EventArgs) Handles chkEncryptPhoneConnectorTrafficV2.CheckedChanged
+        If _LoadInProgress OrElse Not chkEncryptPhoneConnectorTrafficV2.Checked OrElse GlobalSettings.UserOptions.LockdownTransferAccessToken.Length > 31 Then Return
+        Using frm As New frmAccessTokenOptions
+            frm.ShowDialog(Me)
+        End Using
+    End Sub
+
+    ''' <summary>The service closes every resident each night once this is on, so it is confirmed as the mass close is.</summary>
+    Private Sub chkCloseResidentsDaily_CheckStateChanged(sender As Object, e As EventArgs) Handles chkCloseResidentsDaily.CheckStateChanged
+        If _LoadInProgress OrElse Not chkCloseResidentsDaily.Checked Then Return
+        If MsgBox("The service will close every resident account each night between 2 and 4 AM.  Are you sure?", MsgBoxStyle.YesNoCancel) <> MsgBoxResult.Yes Then chkCloseResidentsDaily.Checked = False
+    End Sub
+
+    ''' <summary>
+    ''' These switches govern no other option on the form (the program reads them elsewhere), so
+    ''' turning one on tells what it does, as the other option notices do.
+    ''' </summary>
+    Private Sub OptionNotice(sender As Object, e As EventArgs) Handles chkDeletePreordersCustomerChange.Click, chkDisableOnsiteIndigentPosting.Click, chkEnableVarianceReports.Click, chkEnableCertificateOfAccount.CheckedChanged, chkOnsiteProductsOnly.CheckedChanged, chkRequirePayrollBeforeRelease.CheckStateChanged
+        If _LoadInProgress OrElse Not DirectCast(sender, UltraCheckEditor).Checked Then Return
+        Select Case DirectCast(sender, Control).Name
+            Case chkDeletePreordersCustomerChange.Name : MsgBox("A resident's preorders will be deleted when the resident's location changes.")
+            Case chkDisableOnsiteIndigentPosting.Name : MsgBox("Onsite indigent orders will not be posted to the indigent sales fund.")
+            Case chkEnableVarianceReports.Name : MsgBox("The variance reports will be offered with the reports.")
+            Case chkEnableCertificateOfAccount.Name : MsgBox("The resident screen will offer the certificate of prisoner account with its months.")
+            Case chkOnsiteProductsOnly.Name : MsgBox("Imported products will be marked as onsite items.")
+            Case chkRequirePayrollBeforeRelease.Name : MsgBox("A resident with unpaid payroll cannot be released until it is paid.")
+        End Select
+    End Sub
+
     Private Sub txtCCFeePercent_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtCCFeePercent.KeyPress
         e.Handled = Not (Char.IsDigit(e.KeyChar) OrElse Char.IsControl(e.KeyChar) OrElse (e.KeyChar = "."c AndAlso Not txtCCFeePercent.Text.Contains(".")))
     End Sub
@@ -344,6 +390,82 @@ Partial Public Class frmUserOptions
         For Each item As Infragistics.Win.ValueListItem In cmbDebtTransferFormat.Items
             If CInt(item.DataValue) = DebtExportFormat.SDC Then cmbDebtTransferFormat.SelectedItem = item
         Next
+    End Sub
+
+    ''' <summary>Closes the options, as the check designer button does, and opens a screen of the main window.</summary>
+    Private Sub CloseAndOpen(ScreenName As String, Open As Action(Of Form1))
+        If MsgBox("This will close the options window and open the " & ScreenName & " screen.  Any changes to the options will be lost." & vbNewLine & vbNewLine & "Are you sure?", MsgBoxStyle.YesNoCancel) <> MsgBoxResult.Yes Then Return
+        Open(TFGlobals.MainForm)
+        CloseForm()
+    End Sub
+
+    ''' <summary>Receipts are voided on the Fix Mistakes screen, opened on money receipts as the receive screen's fix link does.</summary>
+    Private Sub cmdVoidReceipt_Click(sender As Object, e As EventArgs) Handles cmdVoidReceipt.Click
+        CloseAndOpen("Fix Mistakes", Sub(Main) Main.ShowFixScreen(Transaction.TransactionType.Add))
+    End Sub
+
+    ''' <summary>Commissary tax is refunded with the order credit, which credits an order's items with their taxes.</summary>
+    Private Sub cmdTaxRefund_Click(sender As Object, e As EventArgs) Handles cmdTaxRefund.Click
+        CloseAndOpen("order credit", Sub(Main) Main.DisplayStack.ShowScreen(DisplayStack.DisplayScreenEnum.OrderCredit, True))
+    End Sub
+
+    ''' <summary>Posts an accounting adjustment between two accounts (managers only), asked for as the fee fix asks.</summary>
+    Private Sub cmdAccountAdjust_Click(sender As Object, e As EventArgs) Handles cmdAccountAdjust.Click
+        Try
+            Dim Answers As New List(Of Object)
+            For Each Prompt As Object() In {New Object() {"Enter the account ID to debit.", frmGetInfo.DataType.Text}, New Object() {"Enter the account ID to credit.", frmGetInfo.DataType.Text}, New Object() {"Enter the amount.", frmGetInfo.DataType.Money}, New Object() {"Enter the comment.", frmGetInfo.DataType.Text}}
+                Dim GetInfoForm As New frmGetInfo
+                GetInfoForm.ShowDialog(CStr(Prompt(0)), "Account Adjustment", CType(Prompt(1), frmGetInfo.DataType))
+                If GetInfoForm.DialogResult <> DialogResult.OK Then Return
+                Answers.Add(GetInfoForm.UserInput)
+            Next
+            Dim Accounts(1) As Account
+            For i As Integer = 0 To 1
+                Dim List As New AccountList
+                List.DBFind(True, AccountList.DBFindEnum.AccountID, CLng(Answers(i)))
+                If List.Count = 0 Then MsgBox("Account " & CStr(Answers(i)) & " was not found.") : Return
+                Accounts(i) = List.Item(0)
+            Next
+            Accounts(0).DBAdjust(GlobalSettings.Database, Nothing, Accounts(1), CLng(Answers(2)), CStr(Answers(3)), Now, Now)
+            MsgBox("Complete")
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>No form edits the automatic holds, so the link asks for each receipt type's hold days (0 for none), as the fee fix asks.</summary>
+    Private Sub lblConfigureAutoHolds_Click(sender As Object, e As EventArgs) Handles lblConfigureAutoHolds.Click
+        Dim Kinds As String() = {"cash", "check", "money order"}
+        Dim Days As Integer() = {GlobalSettings.UserOptions.AutoHoldDaysCash, GlobalSettings.UserOptions.AutoHoldDaysCheck, GlobalSettings.UserOptions.AutoHoldDaysMoneyOrder}
+        For i As Integer = 0 To 2
+            Dim GetInfoForm As New frmGetInfo
+            GetInfoForm.ShowDialog("Enter the days " & Kinds(i) & " receipts are held (0 for none).  Now " & Days(i) & ".", "Automatic Holds")
+            If GetInfoForm.DialogResult <> DialogResult.OK Then Return
+            If Not IsNumeric(GetInfoForm.UserInput) Then MsgBox("That is not a number of days.") : Return
+            Days(i) = CInt(GetInfoForm.UserInput)
+        Next
+        With GlobalSettings.UserOptions
+            .AutoHoldDaysCash = Days(0) : .EnableAutoHoldCash = Days(0) > 0
+            .AutoHoldDaysCheck = Days(1) : .EnableAutoHoldCheck = Days(1) > 0
+            .AutoHoldDaysMoneyOrder = Days(2) : .EnableAutoHoldMoneyOrder = Days(2) > 0
+        End With
+    End Sub
+
+    ''' <summary>Voids every bond of the resident picked (bonds entered on the wrong resident), after a confirmation.</summary>
+    Private Sub lblVoidBondsForResident_Click(sender As Object, e As EventArgs) Handles lblVoidBondsForResident.Click
+        Dim GetInfoForm As New frmGetInfo
+        GetInfoForm.ShowDialog("Select the resident whose bonds are to be voided.", "Void Bonds", frmGetInfo.DataType.Resident)
+        If GetInfoForm.DialogResult <> DialogResult.OK Then Return
+        Dim Resident As FinancialEntity = GetInfoForm.UserInput
+        Dim Bonds As New TransactionList
+        Bonds.DBFind(True, TransactionList.DBFindEnum.BondsByEntityID, Resident.EntityID)
+        Dim Open As List(Of Transaction) = Bonds.Cast(Of Transaction).Where(Function(b) Not b.IsVoided).ToList()
+        If Open.Count = 0 Then MsgBox("The resident has no bonds to void.") : Return
+        If MsgBox("This will void " & Open.Count & " bond(s) of " & Resident.DisplayName & ".  Are you sure?", MsgBoxStyle.YesNoCancel) <> MsgBoxResult.Yes Then Return
+        For Each Bond As Transaction In Open
+            Bond.Void(Nothing, "Bonds voided for resident")
+        Next
+        MsgBox("Complete")
     End Sub
 
     ''' <summary>Each Edit link unlocks the field it names; Save stores the dates only when unlocked.</summary>

@@ -277,6 +277,29 @@ Partial Public Class ucCheckRegister
     End Sub
 
     ''' <summary>
+    ''' Reads a bank statement file in the site's reconciliation format, as the service's statement
+    ''' import does: the checks, ACHs and deposits it lists are marked cleared by the bank, and the
+    ''' register shows them again.
+    ''' </summary>
+    Private Sub lblImportStatement_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblImportStatement.Click
+        Dim Statement As TFFileIOBase
+        Select Case Globals.GlobalSettings.UserOptions.CurrentReconciliationImport
+            Case TFFileIOBase.ReconcileImportFormats.UMB : Statement = New UMBReconcileImport
+            Case TFFileIOBase.ReconcileImportFormats.FNB : Statement = New FNBAutoReconcileImport
+            Case TFFileIOBase.ReconcileImportFormats.FirstSource : Statement = New FirstSourceAutoReconcileImport
+            Case Else
+                MsgBox("Choose the bank's reconciliation import format in the options first.")
+                Exit Sub
+        End Select
+        Dim FileName As String = OpenFileDialogPath("Select the bank statement.", Globals.GlobalSettings.UserOptions.ReconciliationIMportPath, False)
+        If FileName = "" Then Exit Sub
+        Statement.FileName = FileName
+        Dim Errors As String = Statement.Import(TFFileIOBase.FileLockParameters.Lock)
+        MsgBox(If(String.IsNullOrEmpty(Errors), "The statement has been imported.", "The statement was imported with errors:" & vbCrLf & Errors))
+        LoadTransactions(_ReconcileMode)
+    End Sub
+
+    ''' <summary>
     ''' The account combo must be filled before LoadTransactions, because every load reads its items
     ''' and selection to choose the account.
     ''' </summary>

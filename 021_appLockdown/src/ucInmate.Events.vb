@@ -110,6 +110,33 @@ Partial Public Class ucInmate
         UltraExplorerBar1_ItemClick(UltraExplorerBar1, New Infragistics.Win.UltraWinExplorerBar.ItemEventArgs(UltraExplorerBar1.Groups("Bond Tasks").Items("View Bond")))
     End Sub
 
+    ''' <summary>Opens the selected item of the property grid for editing, as the property screen does.</summary>
+    Private Sub gridProperty_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles gridProperty.DoubleClick
+        If gridProperty.Selected.Rows.Count = 0 OrElse Not GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.ResidentProperty) Then Exit Sub
+        Dim Item As ResidentProperty = _ResidentPropertyList.Find(CInt(gridProperty.Selected.Rows(0).Cells("ResidentPropertyID").Value))
+        If Item Is Nothing Then Exit Sub
+        Dim Screen As New frmPropertyEdit
+        Screen.Resident = _Inmate
+        Screen.ResidentProperty = Item
+        Screen.CompleteEdit = True
+        Screen.ShowDialog(_PropertyGroupList, _ResidentPropertyList, True, "", "", "")
+        LoadProperty(Item.GUIDReference)
+    End Sub
+
+    ''' <summary>Descriptions and comments run long: rows grow to show them, as the restrictions grid's do.</summary>
+    Private Sub gridProperty_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles gridProperty.InitializeLayout
+        e.Layout.Override.RowSizing = Infragistics.Win.UltraWinGrid.RowSizing.AutoFree
+    End Sub
+
+    ''' <summary>Each item shows its condition and group name, as the property screen's rows do.</summary>
+    Private Sub gridProperty_InitializeRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs) Handles gridProperty.InitializeRow
+        Dim Item As ResidentProperty = _ResidentPropertyList.Find(CInt(e.Row.Cells("ResidentPropertyID").Value))
+        If Item Is Nothing Then Exit Sub
+        If e.Row.Band.Columns.Exists("Condition") Then e.Row.Cells("Condition").Value = Item.GetConditionName
+        Dim Group As PropertyGroup = If(_PropertyGroupList Is Nothing, Nothing, _PropertyGroupList.Find(Item.PropertyGroupID))
+        If Group IsNot Nothing AndAlso e.Row.Band.Columns.Exists("GroupName") Then e.Row.Cells("GroupName").Value = Group.GroupName
+    End Sub
+
 #End Region
 
 #Region "Picture-button cues"
@@ -261,6 +288,112 @@ Partial Public Class ucInmate
         Else
             MessageBox.Show("You are not allowed to edit Booking IDs.", "Lockdown")
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Starts a new resident under the next automatic ID (one above the highest numeric resident
+    ''' ID, at least the minimum digits), as an unknown ID typed in the search starts one.
+    ''' </summary>
+    Private Sub lblNewAutoID_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblNewAutoID.Click
+        If Not GlobalSettings.CurrentUser.IsAllowed(FinancialEntity.SecureAction) Then Exit Sub
+        Dim Residents As New FinancialEntityList
+        Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident)
+        Dim Highest As Long = 0, ID As Long
+        For Each Resident As FinancialEntity In Residents
+            If Long.TryParse(Resident.ResidentIDString, ID) Then Highest = Math.Max(Highest, ID)
+        Next
+        AddInmateMode = True
+        _Inmate = New FinancialEntity
+        _Inmate.ResidentIDString = (Highest + 1).ToString.PadLeft(GlobalSettings.UserOptions.ResidentIDMinDigits, "0"c)
+        DisplayInmateInfo()
+        txtFirstName.Focus()
+    End Sub
+
+    ''' <summary>Asks the site's phone interface for the resident's phone balance again, as the release refreshes it.</summary>
+    Private Sub lblPhoneBalance_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblPhoneBalance.Click
+        If AddInmateMode OrElse _Inmate Is Nothing OrElse _Inmate.EntityID < 1 Then Exit Sub
+        Dim Fetch As Threading.WaitCallback = Nothing
+        With GlobalSettings.UserOptions
+            If .SyvedexDebitInterfaceEnabled Then
+                _SyvedexDebitService.GetBalanceEntity = _Inmate
+                Fetch = Sub(State) _SyvedexDebitService.DebitInquiry(_Inmate)
+            ElseIf .CysaRiaInterfaceEnabled OrElse .CysaRiaWSInterfaceEnabled OrElse .CysaRiaXMLInterfaceEnabled Then
+                _CysariaDebitService.GetBalanceResidentID = _Inmate.ResidentIDString
+                _CysariaDebitService.ExportSiteCode = .ExportSiteCode
+                _CysariaDebitService.WSEndpoint = .AlvoZaKioskServiceEndpoint
+                Fetch = AddressOf _CysariaDebitService.GetBalance
+            ElseIf .QuaviLiaWSInterfaceEnabled Then
+                _QuaviLiaService.GetBalanceResidentID = _Inmate.ResidentIDString
+                Fetch = AddressOf _QuaviLiaService.GetBalance
+            ElseIf .ComAppDebitWSInterfaceEnabled Then
+                _ComAppDebitTimeService.GetBalanceResidentID = _Inmate.ResidentIDString
+                Fetch = AddressOf _ComAppDebitTimeService.GetBalance
+            End If
+        End With
+        If Fetch Is Nothing Then Exit Sub
+        lblPhoneBalanceValue.Visible = True
+        lblPhoneBalanceValue.Text = "Loading..."
+        Threading.ThreadPool.QueueUserWorkItem(Fetch)
+    End Sub
+
+    ''' <summary>Changes the resident's phone password to the number entered (the link shows with the PIN reset right).</summary>
+    Private Sub lblResetPhonePassword_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblResetPhonePassword.Click
+        If _Inmate Is Nothing OrElse _Inmate.EntityID < 1 Then Exit Sub
+        Dim GetInfoForm As New frmGetInfo
+        GetInfoForm.ShowDialog("Enter the new phone password for " & _Inmate.DisplayName & ".", "Phone Password")
+        If GetInfoForm.DialogResult <> DialogResult.OK Then Exit Sub
+        Dim Password As Integer
+        If Not Integer.TryParse(CStr(GetInfoForm.UserInput).Trim, Password) OrElse Password < 0 Then
+            MsgBox("The phone password must be a number.")
+            Exit Sub
+        End If
+        _Inmate.PhonePassword = Password
+        _Inmate.DBUpdate(Nothing)
+        MsgBox("The phone password has been changed.")
+    End Sub
+
+    ''' <summary>Shows the resident's debt owed to one fund: the all-debt report for the fund picked, over the report dates.</summary>
+    Private Sub lblAllDebtByFund_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblAllDebtByFund.Click
+        If _Inmate Is Nothing OrElse _Inmate.EntityID < 1 Then Exit Sub
+        Dim Funds As New SortedList
+        For Each Fund As FinancialEntity In GlobalSettings.SiteFunds
+            Funds(Fund.Name) = CInt(Fund.EntityID)
+        Next
+        Dim GetInfoForm As New frmGetInfo
+        GetInfoForm.ShowDialog("Select the fund.", "Debt By Fund", frmGetInfo.DataType.Dropdown, Funds)
+        If GetInfoForm.DialogResult <> DialogResult.OK OrElse GetInfoForm.UserInput Is Nothing Then Exit Sub
+        RunAllDebtReport(ViewPrintEnum.View, _Inmate, CDate(dtStartDate.Value).Date, MaxDayDate(CDate(dtEndDate.Value)), CInt(GetInfoForm.UserInput.DataValue))
+    End Sub
+
+    ''' <summary>Export Debt is offered while a debt transfer is selected, the transaction it exports.</summary>
+    Private Sub UcTransactionList1_SelectionChanged() Handles UcTransactionList1.SelectionChanged
+        Dim Selected As Transaction = UcTransactionList1.SelectedTransaction
+        UltraExplorerBar1.Groups("Common Tasks").Items("ExportDebt").Visible = Selected IsNot Nothing AndAlso Selected.Type = Transaction.TransactionType.ResidentDebtTransfer
+    End Sub
+
+    ''' <summary>A new mask shows the resident's birthdate again in it.</summary>
+    Private Sub meBirthdate_MaskChanged(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinMaskedEdit.MaskChangedEventArgs) Handles meBirthdate.MaskChanged
+        If _Inmate IsNot Nothing AndAlso _Inmate.Birthday > #1/1/1900# Then meBirthdate.Text = _Inmate.Birthday
+    End Sub
+
+    ''' <summary>The resident's picture (PhotoFile in the photo folder) loads once the resident shows.</summary>
+    Private Sub timLoadPicture_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles timLoadPicture.Tick
+        timLoadPicture.Stop()
+        Dim PhotoPath As String = If(_Inmate Is Nothing OrElse String.IsNullOrEmpty(_Inmate.PhotoFile), "", IO.Path.Combine(GlobalSettings.UserOptions.PhotoFolder, _Inmate.PhotoFile))
+        picResident.Image = If(PhotoPath <> "" AndAlso IO.File.Exists(PhotoPath), Image.FromFile(PhotoPath), Nothing)
+    End Sub
+
+    ''' <summary>Enter in the first name moves on to the middle name, as Tab does.</summary>
+    Private Sub txtFirstName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtFirstName.KeyPress
+        If e.KeyChar = ChrW(Keys.Enter) Then
+            txtMiddleName.Focus()
+            e.Handled = True
+        End If
+    End Sub
+
+    ''' <summary>Frames the resident's picture on its page.</summary>
+    Private Sub UltraTabPageControl2_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles UltraTabPageControl2.Paint
+        If picResident.Visible Then ControlPaint.DrawBorder(e.Graphics, Rectangle.Inflate(picResident.Bounds, 1, 1), Color.Gray, ButtonBorderStyle.Solid)
     End Sub
 
 #End Region

@@ -74,6 +74,7 @@ Partial Public Class ucInmate
             If _Inmate.EntityID > 0 Then UpdateReleaseDisplay()
 
             UcInmateStatus1.Inmate = _Inmate
+            timLoadPicture.Start()
             UpdateDisplay()
 
             ' The open tab shows the new resident's details.
