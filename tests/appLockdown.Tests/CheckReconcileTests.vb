@@ -57,4 +57,37 @@ Public Class CheckReconcileTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ImportedStatementMarksItsChecksClearedByTheBank()
+        Dim Payee As FinancialEntity = OpenSite.OpenEntity("STMT1", FinancialEntity.EntityGroupEnum.Resident, 10000)
+        Payee.CheckDisbursement(Globals.GlobalSettings.Database, Nothing, "STATEMENT PAYEE", 7301, 2000, "", False, False, Now, Now, "", 0, 0, OpenSite.Bank.BankAccountID, False)
+        ' The statement names the bank by its account number, which the site's bank is given.
+        If OpenSite.Bank.AccountNumber = 0 Then
+            OpenSite.Bank.AccountNumber = 4411
+            OpenSite.Bank.DBUpdate()
+            Globals.GlobalSettings.LoadBankAccounts()
+        End If
+        Dim Statement As String = IO.Path.Combine(IO.Path.GetTempPath(), "statement" & Guid.NewGuid.ToString("N") & ".csv")
+        IO.File.WriteAllLines(Statement, {"Date,Serial,Description,Account,Credit,Debit", Today.ToString("MM/dd/yyyy") & ",7301,CHECK," & OpenSite.Bank.AccountNumber & ",,20.00"})
+        Globals.GlobalSettings.UserOptions.CurrentReconciliationImport = TFFileIOBase.ReconcileImportFormats.FirstSource
+        Globals.GlobalSettings.UserOptions.UseSecureFileDialog = True
+        Dim Window As New ScreenEntries
+        Try
+            ' The register's Import Statement link, the statement picked in the program's file dialog.
+            Dim Register As ucCheckRegister = DirectCast(Window.MainForm.DisplayStack.ShowScreen(DisplayStack.DisplayScreenEnum.CheckRegister, True), ucCheckRegister)
+            Window.OnDialog = Function(f As Form)
+                                  If Not TypeOf f Is frmSecureFileExplorer Then Return False
+                                  DirectCast(f, frmSecureFileExplorer).SelectedPath = Statement
+                                  f.DialogResult = DialogResult.OK
+                                  Return True
+                              End Function
+            Window.Watch(Sub() GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(MainWindowTests.Find(Of Control)(Register, "lblImportStatement"), {EventArgs.Empty}))
+            Assert.True(CBool(Globals.GlobalSettings.Database.SQLScalar("SELECT IsBankCleared FROM Transactions WHERE CheckNumber = @Number", {New System.Data.SqlClient.SqlParameter("@Number", 7301)})))
+        Finally
+            Globals.GlobalSettings.UserOptions.UseSecureFileDialog = False
+            Globals.GlobalSettings.UserOptions.CurrentReconciliationImport = TFFileIOBase.ReconcileImportFormats.DefaultFormat
+            Window.Close()
+        End Try
+    End Sub
+
 End Class

@@ -54,6 +54,36 @@ Public Class ResidentScreenTests
     End Sub
 
     <Fact>
+    Public Sub ResidentLinksChangeThePhonePasswordAndStartANewAutoID()
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("PWD" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 0)
+        Dim Window As New ScreenEntries
+        Try
+            ScreenEntries.ClickItem(Window.MainForm, MainWindowTests.Find(Of UltraExplorerBar)(Window.MainForm, "UltraExplorerBar1"), "EditInmate")
+            Dim Screen As ucInmate = DirectCast(Window.TopScreen(), ucInmate)
+            GetType(ucInmate).GetMethod("UcInmateFindDropdown1_InmateSelected", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Screen, {Resident, True})
+            Dim Click As Action(Of String) = Sub(Name) Window.Watch(Sub() GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(MainWindowTests.Find(Of Control)(Screen, Name), {EventArgs.Empty}))
+
+            ' The phone password link takes the new password typed in its prompt.
+            Window.OnDialog = Function(f As Form)
+                                  If Not TypeOf f Is frmGetInfo Then Return False
+                                  MainWindowTests.Find(Of Control)(f, "txtData").Text = "4321"
+                                  MainWindowTests.Find(Of Button)(f, "cmdOK").PerformClick()
+                                  Return True
+                              End Function
+            Click("lblResetPhonePassword")
+            Dim Saved As New FinancialEntityList
+            Saved.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Resident.EntityID)
+            Assert.Equal(4321, Saved.Item(0).PhonePassword)
+
+            ' New ID Number starts a new resident under a numeric ID.
+            Click("lblNewAutoID")
+            Assert.True(Screen.Inmate.EntityID < 1 AndAlso Long.Parse(Screen.Inmate.ResidentIDString) > 0, Screen.Inmate.ResidentIDString)
+        Finally
+            Window.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub EachResidentAndTransactionEntryOpensItsScreen()
         Dim Window As New ScreenEntries
         Try

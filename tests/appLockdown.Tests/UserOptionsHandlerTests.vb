@@ -58,9 +58,52 @@ Public Class UserOptionsHandlerTests
                     Assert.Equal("UltraTabPageControl8", Link.Parent.Name)
                     Link.GetType().GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Link, {EventArgs.Empty})
                     Assert.True(Find("ucMinDebt").Enabled)
+
+                    ' Tax by subtotal and commissary collection exclude each other; the collection report's
+                    ' SSN column shows SSNs or locations; the cashless import settings serve the cashless formats.
+                    ' (These two follow CheckStateChanged, which a click raises, as the user's does.)
+                    Dim Tick As Action(Of String, Boolean) = Sub(Name, Value) If Box(Name).Checked <> Value Then GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Box(Name), {EventArgs.Empty})
+                    For Each Switch As Boolean In {True, False}
+                        Tick("chkResidentTaxBySubtotal", Switch)
+                        Assert.True(Box("chkCollectCommissary").Enabled = Not Switch, "commissary collection " & Switch)
+                        Tick("chkShowSSNBilling", Switch)
+                        Assert.True(Box("chkShowLocationCollectionReport").Enabled = Not Switch, "location on collections " & Switch)
+                    Next
+                    Dim Export As Infragistics.Win.UltraWinEditors.UltraComboEditor = DirectCast(Find("cmbExportFormat"), Infragistics.Win.UltraWinEditors.UltraComboEditor)
+                    For Index As Integer = 0 To Export.Items.Count - 1
+                        Export.SelectedIndex = Index
+                        Dim Format As Integer = CInt(Export.Items(Index).DataValue)
+                        Assert.True(Find("lblConfigureCashlessProductImport").Enabled = (Format = TFOrderIO.OrderFormatEnum.CASHLESS OrElse Format = TFOrderIO.OrderFormatEnum.CashlessDrIS_DEF), "export format " & Format)
+                    Next
                 End Sub))
         Finally
             OptionsScreensTests.CloseMainWindow(MainForm)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub VoidReceiptOpensFixMistakesOnMoneyReceipts()
+        Dim Window As New ScreenEntries
+        Try
+            ' The options' Void Receipt button, its question answered Yes: the options close on the
+            ' Fix Mistakes screen listing money receipts.
+            Dim Clicked As Boolean = False, Waited As Integer = 0
+            Window.OnDialog = Function(f As Form)
+                                  If TypeOf f Is frmUserOptions Then
+                                      If Not Clicked Then Clicked = True : f.BeginInvoke(New Action(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.Controls.Find("cmdVoidReceipt", True).Single(), {EventArgs.Empty})))
+                                      ' Options still open after 3 s are closed.
+                                      Waited += 1
+                                      Return Waited < 20
+                                  End If
+                                  Dim Yes As Button = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
+                                  If Yes IsNot Nothing Then Yes.PerformClick()
+                                  Return Yes IsNot Nothing
+                              End Function
+            Window.Watch(Sub() OptionsScreensTests.ClickTool(Window.MainForm, "Options"))
+            Dim Fix As ucVoidTransaction = DirectCast(Window.TopScreen(), ucVoidTransaction)
+            Assert.True(Fix.DisplayMoneyReceipts AndAlso Not Fix.DisplayChecks)
+        Finally
+            Window.Close()
         End Try
     End Sub
 
