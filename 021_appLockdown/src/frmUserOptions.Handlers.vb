@@ -300,15 +300,15 @@ Partial Public Class frmUserOptions
     End Sub
 
     ''' <summary>
-    ''' These switches govern no other option on the form (the program reads them elsewhere), so
-    ''' turning one on tells what it does, as the other option notices do.
+    ''' These switches govern no other option on the form (the program reads them elsewhere; no
+    ''' code reads the variance switch yet), so turning one on tells what it does.
     ''' </summary>
     Private Sub OptionNotice(sender As Object, e As EventArgs) Handles chkDeletePreordersCustomerChange.Click, chkDisableOnsiteIndigentPosting.Click, chkEnableVarianceReports.Click, chkEnableCertificateOfAccount.CheckedChanged, chkOnsiteProductsOnly.CheckedChanged, chkRequirePayrollBeforeRelease.CheckStateChanged
         If _LoadInProgress OrElse Not DirectCast(sender, UltraCheckEditor).Checked Then Return
         Select Case DirectCast(sender, Control).Name
             Case chkDeletePreordersCustomerChange.Name : MsgBox("A resident's preorders will be deleted when the resident's location changes.")
             Case chkDisableOnsiteIndigentPosting.Name : MsgBox("Onsite indigent orders will not be posted to the indigent sales fund.")
-            Case chkEnableVarianceReports.Name : MsgBox("The variance reports will be offered with the reports.")
+            Case chkEnableVarianceReports.Name : MsgBox("Variance reports are turned on once the options are saved.")
             Case chkEnableCertificateOfAccount.Name : MsgBox("The resident screen will offer the certificate of prisoner account with its months.")
             Case chkOnsiteProductsOnly.Name : MsgBox("Imported products will be marked as onsite items.")
             Case chkRequirePayrollBeforeRelease.Name : MsgBox("A resident with unpaid payroll cannot be released until it is paid.")
