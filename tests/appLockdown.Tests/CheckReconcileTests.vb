@@ -84,7 +84,8 @@ Public Class CheckReconcileTests
     <Fact>
     Public Sub ImportedStatementMarksItsChecksClearedByTheBank()
         Dim Payee As FinancialEntity = OpenSite.OpenEntity("STMT1", FinancialEntity.EntityGroupEnum.Resident, 10000)
-        Payee.CheckDisbursement(Globals.GlobalSettings.Database, Nothing, "STATEMENT PAYEE", 7301, 2000, "", False, False, Now, Now, "", 0, 0, OpenSite.Bank.BankAccountID, False)
+        Dim Number As Integer = New Random().Next(80000, 90000)
+        Payee.CheckDisbursement(Globals.GlobalSettings.Database, Nothing, "STATEMENT PAYEE", Number, 2000, "", False, False, Now, Now, "", 0, 0, OpenSite.Bank.BankAccountID, False)
         ' The statement names the bank by its account number, which the site's bank is given.
         If OpenSite.Bank.AccountNumber = 0 Then
             OpenSite.Bank.AccountNumber = 4411
@@ -92,7 +93,7 @@ Public Class CheckReconcileTests
             Globals.GlobalSettings.LoadBankAccounts()
         End If
         Dim Statement As String = IO.Path.Combine(IO.Path.GetTempPath(), "statement" & Guid.NewGuid.ToString("N") & ".csv")
-        IO.File.WriteAllLines(Statement, {"Date,Serial,Description,Account,Credit,Debit", Today.ToString("MM/dd/yyyy") & ",7301,CHECK," & OpenSite.Bank.AccountNumber & ",,20.00"})
+        IO.File.WriteAllLines(Statement, {"Date,Serial,Description,Account,Credit,Debit", Today.ToString("MM/dd/yyyy") & "," & Number & ",CHECK," & OpenSite.Bank.AccountNumber & ",,20.00"})
         Globals.GlobalSettings.UserOptions.CurrentReconciliationImport = TFFileIOBase.ReconcileImportFormats.FirstSource
         Globals.GlobalSettings.UserOptions.UseSecureFileDialog = True
         Dim Window As New ScreenEntries
@@ -106,7 +107,7 @@ Public Class CheckReconcileTests
                                   Return True
                               End Function
             Window.Watch(Sub() GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(MainWindowTests.Find(Of Control)(Register, "lblImportStatement"), {EventArgs.Empty}))
-            Assert.True(CBool(Globals.GlobalSettings.Database.SQLScalar("SELECT IsBankCleared FROM Transactions WHERE CheckNumber = @Number", {New System.Data.SqlClient.SqlParameter("@Number", 7301)})))
+            Assert.True(CBool(Globals.GlobalSettings.Database.SQLScalar("SELECT IsBankCleared FROM Transactions WHERE CheckNumber = @Number", {New System.Data.SqlClient.SqlParameter("@Number", Number)})))
         Finally
             Globals.GlobalSettings.UserOptions.UseSecureFileDialog = False
             Globals.GlobalSettings.UserOptions.CurrentReconciliationImport = TFFileIOBase.ReconcileImportFormats.DefaultFormat
