@@ -294,6 +294,18 @@ Namespace Global.Infragistics.Win.UltraWinEditors
         End Property
         Public Property UseFlatMode As DefaultableBoolean
         Public Property UseOsThemes As DefaultableBoolean
+        ''' <summary>
+        ''' Set through CheckState, so that CheckStateChanged follows CheckedChanged as it does on
+        ''' Windows (Mono's CheckBox raises only CheckedChanged when Checked is set).
+        ''' </summary>
+        Public Shadows Property Checked As Boolean
+            Get
+                Return MyBase.Checked
+            End Get
+            Set(value As Boolean)
+                If value <> MyBase.Checked Then CheckState = If(value, Windows.Forms.CheckState.Checked, Windows.Forms.CheckState.Unchecked)
+            End Set
+        End Property
         Protected Overrides Sub OnCheckedChanged(e As EventArgs)
             MyBase.OnCheckedChanged(e)
             RaiseEvent CheckedValueChanged(Me, EventArgs.Empty)
