@@ -66,7 +66,7 @@ Public Class ucWRDebitCardLoad
         ' allows it.
         Dim Contacts As New ContactList
         Dim ResidentContact As Contact = Nothing
-        Contacts.DBFind(ContactList.DBFindEnum.ByEntityID, _Resident.EntityID, Contact.ContactType.Primary)
+        Contacts.DBFind(ContactList.DBFindEnum.ByEntityID, _Resident.EntityID)
         For Each c As Contact In Contacts
             If ResidentContact Is Nothing OrElse c.Type = 1 Then ResidentContact = c
         Next

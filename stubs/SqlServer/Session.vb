@@ -773,6 +773,8 @@ Public Class Session
         If TypeOf v Is Decimal Then Return CDbl(DirectCast(v, Decimal))
         If TypeOf v Is TimeSpan Then Return DirectCast(v, TimeSpan).ToString()
         If TypeOf v Is Integer OrElse TypeOf v Is Short OrElse TypeOf v Is Byte Then Return Convert.ToInt64(v)
+        ' Mono.Data.Sqlite reads text up to its first NUL, so text is kept as it reads back (a row read and written back still matches).
+        If TypeOf v Is String AndAlso CStr(v).Contains(ControlChars.NullChar) Then Return CStr(v).Substring(0, CStr(v).IndexOf(ControlChars.NullChar))
         Return v
     End Function
 
