@@ -13,7 +13,7 @@ Namespace Global.Infragistics.Win.UltraWinMaskedEdit
         Public Property Revert As Boolean
     End Class
 
-    ''' <summary>A text box with an input mask; Value is the text, or the date/time it holds.</summary>
+    ''' <summary>A text box with an input mask; Value is the text entered, or the date/time it holds.</summary>
     Public Class UltraMaskedEdit
         Inherits MaskedTextBox
         Implements ISupportInitialize
@@ -108,14 +108,10 @@ Namespace Global.Infragistics.Win.UltraWinMaskedEdit
         End Property
         Public Property Value As Object
             Get
-                ' Nothing typed yet: no value.
-                Dim empty As Boolean = If(MaskedTextProvider IsNot Nothing AndAlso Mask.Length > 0, MaskedTextProvider.AssignedEditPositionCount = 0, Text.Length = 0)
-                If empty AndAlso Nullable Then Return Nothing
-                If _editAs = EditAsType.Date OrElse _editAs = EditAsType.DateTime OrElse _editAs = EditAsType.Time OrElse _editAs = EditAsType.DateTimeValue Then
-                    Dim d As Date
-                    If Date.TryParse(Text, d) Then Return d
-                    Return If(Nullable, Nothing, CObj(Text))
-                End If
+                ' Nothing entered (no letter or digit: an empty box, or only literals such as "//" or "--"): no value, DBNull as the callers test.
+                If Nullable AndAlso Not Text.Any(AddressOf Char.IsLetterOrDigit) Then Return DBNull.Value
+                Dim d As Date
+                If (_editAs = EditAsType.Date OrElse _editAs = EditAsType.DateTime OrElse _editAs = EditAsType.Time OrElse _editAs = EditAsType.DateTimeValue) AndAlso Date.TryParse(Text, d) Then Return d
                 Return Text
             End Get
             Set(value As Object)
