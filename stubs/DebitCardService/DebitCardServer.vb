@@ -48,11 +48,8 @@ Public Class DebitCardServer
     Private ReadOnly _Loads As New List(Of Load)
     Public ReadOnly Url As String
 
-    ''' <summary>Port 0 takes a free port. Stock: the numbers of the cards issued to the site, held by nobody.</summary>
-    Public Sub New(ByVal Port As Integer, ByVal ParamArray Stock() As String)
-        For Each Number As String In Stock
-            NewCard(Number, False)
-        Next
+    ''' <summary>Port 0 takes a free port.</summary>
+    Public Sub New(ByVal Port As Integer)
         If Port = 0 Then
             Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
             l.Start()
@@ -65,6 +62,15 @@ Public Class DebitCardServer
         Dim t As New Threading.Thread(AddressOf Listen)
         t.IsBackground = True
         t.Start()
+    End Sub
+
+    ''' <summary>Cards the vendor issues to the site, held by nobody, by their numbers.</summary>
+    Public Sub Issue(ByVal ParamArray Numbers() As String)
+        SyncLock Me
+            For Each Number As String In Numbers
+                NewCard(Number, False)
+            Next
+        End SyncLock
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -6,7 +6,8 @@
 Public Module Program
 
     Public Sub Main(ByVal args() As String)
-        Using Server As New DebitCardServer(If(args.Length > 0, CInt(args(0)), 8735), args.Skip(1).ToArray)
+        Using Server As New DebitCardServer(If(args.Length > 0, CInt(args(0)), 8735))
+            Server.Issue(args.Skip(1).ToArray)
             Console.WriteLine("Debit card service stand-in at " & Server.Url & " with " & Math.Max(args.Length - 1, 0) & " cards; Enter stops it")
             ' Without a console (started in the background) it runs until it is killed.
             If Console.ReadLine() Is Nothing Then Threading.Thread.Sleep(Threading.Timeout.Infinite)

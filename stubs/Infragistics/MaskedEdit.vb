@@ -142,6 +142,8 @@ Namespace Global.Infragistics.Win.UltraWinMaskedEdit
         Public Shadows Property BorderStyle As UIElementBorderStyle
 
         Protected Overrides Sub OnValidating(e As CancelEventArgs)
+            ' Windows validates the box being left, and on closing a form only the focused one; Mono validates every box of a closing form.
+            If Not Focused Then Exit Sub
             If Text.Trim().Length > 0 AndAlso Not MaskCompleted AndAlso MaskedTextProvider IsNot Nothing AndAlso MaskedTextProvider.AssignedEditPositionCount > 0 Then
                 Dim a As New MaskValidationErrorEventArgs()
                 RaiseEvent MaskValidationError(Me, a)

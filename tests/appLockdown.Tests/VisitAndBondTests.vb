@@ -6,7 +6,8 @@ Imports Visits = libLockdown.VisitationLogService
 ''' <summary>
 ''' A visit voided through the visitor screen's Fix Visit task (against the visitation log stand-in,
 ''' stubs/VisitationLogService, reached through the VisitationLogEndpoint option), a nonresident
-''' bond recorded through its dialog from the main window's menu, and paid bonds swept to their
+''' bond recorded through its dialog from the main window's menu, a resident's new bond with its
+''' dates left blank, and paid bonds swept to their
 ''' agency by the bond sweep and the advanced bond sweep.
 ''' </summary>
 <Collection("Program")>
@@ -143,6 +144,41 @@ Public Class VisitAndBondTests
             Assert.Equal(0L, CLng(Person.GetPrimaryAccountBalance(OpenSite.Bank.BankAccountID)))
             Assert.Equal(50000L, CLng(Agency.GetPrimaryAccountBalance(OpenSite.Bank.BankAccountID)))
         Finally
+            Window.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ANewBondWithItsDatesLeftBlankIsSavedWithoutDates()
+        Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+        Dim Agency As FinancialEntity = NewAgency(Tag)
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("BND" & Tag, FinancialEntity.EntityGroupEnum.Resident, 0)
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        ' The English (US) culture the program is started with: the bond screen reads back the money it formats.
+        Dim Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Try
+            Dim Screen As ucInmate = ResidentBillingScreenTests.OpenResidentScreen(Window)
+            GetType(ucInmate).GetMethod("UcInmateFindDropdown1_InmateSelected", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Screen, {Resident, True})
+            Window.OnDialog = ResidentBillingScreenTests.SaveDialog(Of frmBondEdit)(
+                Sub(f)
+                    GetType(frmBondEdit).GetMethod("afCounty_AccountSelected", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {Agency, True})
+                    Part(f, "txtCaseNumber").Text = "CASE-" & Tag
+                    Part(f, "nmAmount").Value = 20000
+                End Sub, Seen)
+            Window.Watch(Sub() Handler(Screen, "cmdNewBond_Click"))
+
+            Dim Bonds As New TransactionList
+            Bonds.DBFind(True, TransactionList.DBFindEnum.BondsByEntityID, Resident.EntityID)
+            Assert.True(Bonds.Count = 1, String.Join(vbLf, Seen))
+            Dim Details As New TransactionDetailList
+            Details.DBFind(Bonds, TransactionDetailList.DBFindListEnum.ByTransactionID)
+            Dim Detail As TransactionDetail = Details.Find(TransactionDetailList.FindEnum.ByTransactionID, Bonds.Item(0).TransactionID)
+            Assert.Equal(#1/1/1900#, Detail.CourtDateTime)
+            Assert.Equal(#1/1/1900#, Detail.BondOffenseDate)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Culture
             Window.Close()
         End Try
     End Sub
