@@ -92,7 +92,7 @@ Partial Public Class FinancialEntity
         Try
             GlobalSettings.Database.JoinTransaction()
             Dim TransactionID As Long = BillInternal(Nothing, CardFund, Moved, "Work release card load " & Cards(0).ItemNumber, Transaction.BillTypeEnum.WRAchTransfer,
-                                                      0, 0, DateNow(), DateNow(), "", 0, 0, 0, False, 0, True, True, Nothing, 0)
+                                                      0, 0, DateNow(), DateNow(), "", 0, 0, 0, True, 0, True, True, Nothing, 0)
             If Not GlobalSettings.UserOptions.DebitDemoMode Then DebitCardsTokenized.SetPINAndLoad(CInt(TransactionID), Me, Cards(0).ItemNumber, CInt(Moved))
             GlobalSettings.Database.CommitTransaction()
         Catch ex As Exception
@@ -119,7 +119,7 @@ Partial Public Class FinancialEntity
         Try
             GlobalSettings.Database.JoinTransaction()
             Dim TransactionID As Long = CardFund.BillInternal(Nothing, Me, Balance, "Work release card unload " & PerDiemCard.ItemNumber, Transaction.BillTypeEnum.WRAchTransfer,
-                                                               0, 0, DateNow(), DateNow(), "", 0, 0, 0, False, 0, True, True, Nothing, 0)
+                                                               0, 0, DateNow(), DateNow(), "", 0, 0, 0, True, 0, True, True, Nothing, 0)
             DebitCardsTokenized.UnloadAndVoidCard(PerDiemCard.ItemNumber, Balance, TransactionID, GUIDRef.ToString)
             GlobalSettings.Database.CommitTransaction()
         Catch ex As Exception
