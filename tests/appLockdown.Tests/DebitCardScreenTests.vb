@@ -127,6 +127,9 @@ Public Class DebitCardScreenTests
                 Releases.DBFind(True, DebitReleaseList.DBFindEnum.ByDatePostedAndEntityID, Residents(i).EntityID, Today.AddDays(-1), Today.AddDays(2))
                 Dim Release As DebitRelease = Assert.Single(Releases.Cast(Of DebitRelease))
                 Assert.True(Release.IsLoaded AndAlso Release.CardGUID.Length = 36)
+                Dim Bill As New TransactionList
+                Bill.DBFind(True, TransactionList.DBFindEnum.TransactionByID, Release.TransactionID)
+                Assert.Equal(3000L, CLng(Bill.Item(0).WriteAmount))
             Next
 
             ' A load above the resident's balance is refused; nothing moves.
