@@ -66,6 +66,7 @@ Partial Public Class FinancialEntity
             .Type = Transaction.TransactionType.SettlementReceipt
             .PrimaryEntityID = Settlements(0).PrimaryEntityID
             .ParentTransactionID = SettlementTransactionID
+            .OrigTransactionID = SettlementTransactionID
             .WriteAmount = If(CStr(Amount) = "", Settlements(0).WriteAmount, CLng(CDec(Amount) * 100))
             .CheckNumber = CheckNumber
             .BankAccountID = Settlements(0).BankAccountID

@@ -1389,6 +1389,7 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             _binding = True
             Try
                 _rowWrappers.Clear()
+                _pendingInit.Clear()
                 If _boundList IsNot Nothing Then RemoveHandler _boundList.ListChanged, AddressOf BoundListChanged
                 _boundList = Nothing
                 MyBase.DataSource = Nothing
@@ -1600,15 +1601,18 @@ Namespace Global.Infragistics.Win.UltraWinGrid
                 w = New UltraGridRow(Me, r)
                 _rowWrappers(r) = w
             End If
+            If _pendingInit.Remove(r) Then FireInitializeRow(w, False)
             Return w
         End Function
+        ''' <summary>Rows bound between BeginUpdate and EndUpdate: as Infragistics, each gets InitializeRow once, when first read or at EndUpdate, so a bind repeated while updating raises it once.</summary>
+        Private ReadOnly _pendingInit As New HashSet(Of DataGridViewRow)
 
         Friend Sub FireInitializeRow(row As UltraGridRow, reInitialize As Boolean)
             RaiseEvent InitializeRow(Me, New InitializeRowEventArgs(row, reInitialize))
         End Sub
         Private Sub InitializeAllRows(reInitialize As Boolean)
             For i As Integer = 0 To Rows.Count - 1
-                FireInitializeRow(Rows(i), reInitialize)
+                If _updating > 0 AndAlso Not reInitialize Then _pendingInit.Add(MyBase.Rows(i)) Else FireInitializeRow(Rows(i), reInitialize)
             Next
         End Sub
 
@@ -1778,7 +1782,11 @@ Namespace Global.Infragistics.Win.UltraWinGrid
         Public Sub EndUpdate()
             If _updating > 0 Then _updating -= 1
             ResumeLayout()
-            If _updating = 0 Then Invalidate()
+            If _updating > 0 Then Return
+            For i As Integer = 0 To Rows.Count - 1
+                WrapRow(MyBase.Rows(i))
+            Next
+            Invalidate()
         End Sub
         Public ReadOnly Property IsUpdating As Boolean
             Get

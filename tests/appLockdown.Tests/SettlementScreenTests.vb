@@ -1,8 +1,10 @@
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
-''' A resident's balance settled to the sweep fund by check is waiting on Banking › Receive
-''' Settlement and listed on Banking › Settlement History, both opened through Form1's own handler.
+''' Banking › Settlement, opened through Form1's own handler, settles a resident's balance held in
+''' the drawer's bank account to the bank account the resident now banks with: the check is made
+''' and printed, the resident is at 0, and the settlement waits on Banking › Receive Settlement;
+''' received, it and its receipt are listed on Banking › Settlement History.
 ''' </summary>
 <Collection("Program")>
 Public Class SettlementScreenTests
@@ -11,43 +13,80 @@ Public Class SettlementScreenTests
     End Sub
 
     <Fact>
-    Public Sub ASettlementWaitsToBeReceivedAndIsInTheHistory()
+    Public Sub ASettlementMadeOnTheScreenIsReceivedAndInTheHistory()
         Dim Resident As FinancialEntity = OpenSite.OpenEntity("STL" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 2000)
         Dim Fund As FinancialEntity = OpenSite.OpenEntity("SWP" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.SiteFund, 0)
-        Dim Residents As New FinancialEntityList
-        Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Resident.EntityID)
-        ' The amounts as the settlement screen holds them: $20.00 primary, no savings.
-        Dim Balances As New Hashtable From {{Resident.EntityID, New ArrayList From {20, 0, 0}}}
+        Dim Banks As New BankAccountList
+        Dim Target As BankAccount = Banks.NewBankAccount
+        Target.AccountName = "NEW " & Resident.Name
+        Target.DBNew()
+        Globals.GlobalSettings.LoadBankAccounts()
+        Resident.PrimaryBankAccountID = Target.BankAccountID
+        Resident.DBUpdate()
+        Dim SavedSweep As Long = Globals.GlobalSettings.UserOptions.SweepEntityID
+        Globals.GlobalSettings.UserOptions.SweepEntityID = Fund.EntityID
         Dim Bank As Integer = CInt(Globals.GlobalSettings.CashDrawer.BankAccountID)
-        Dim SettlementID As Long = Fund.CreateSettlement(Residents, Fund, Balances, "Weekly", "SWEEP", Bank, "", "", Bank, 5001, Transaction.SettlementTypeEnum.Check)
-        Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Resident.EntityID)
-        Assert.Equal(0, Residents.Item(0).GetPrimaryAccountBalance(Bank))
-
+        Dim CheckNumber As Integer = New Random().Next(60000, 69999)
+        ' The grid's amounts read back as "$ 20.00" texts, as the program started in English (US) reads them.
+        Dim SavedCulture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
         Dim Window As New ScreenEntries
         Try
-            For Each Entry As String In {"Receive Settlement", "Settlement History"}
-                Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, Entry))
-                Dim Grid As UltraGrid = MainWindowTests.Find(Of UltraGrid)(Window.TopScreen(), "gridTransactions")
-                Dim Row As UltraGridRow = Grid.Rows.Cast(Of UltraGridRow).SingleOrDefault(Function(r) CLng(r.Cells("TransactionID").Value) = SettlementID)
-                Assert.True(Row IsNot Nothing AndAlso Not Row.Hidden, Entry)
-                Window.MainForm.DisplayStack.CloseScreen()
-            Next
+            Dim Seen As New List(Of String)
+            Window.OnDialog = ReportScreenTests.Record(Seen)
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Settlement"))
+            Dim Screen As ucSettlementCheck = DirectCast(Window.TopScreen(), ucSettlementCheck)
+            ' The settlement to the resident's new bank, the resident included, on a check of $20.00.
+            Window.Watch(Sub()
+                             For i As Integer = 1 To 10
+                                 Application.DoEvents()
+                                 Threading.Thread.Sleep(20)
+                             Next
+                             Dim ToBank As Infragistics.Win.UltraWinEditors.UltraComboEditor = MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(Screen, "cmbToBankAccount")
+                             ToBank.SelectedIndex = Enumerable.Range(0, ToBank.Items.Count).First(Function(i) CType(ToBank.Items(i).DataValue, BankAccount).BankAccountID = Target.BankAccountID)
+                             Screen.cmbToBankAccount_SelectionChanged(ToBank, EventArgs.Empty)
+                             MainWindowTests.Find(Of CheckBox)(Screen, "chkSelectAll").Checked = True
+                             Dim Check As ucCheck = MainWindowTests.Find(Of ucCheck)(Screen, "UcCheck1")
+                             Check.PayTo = "NEW BANK"
+                             Check.Amount = 2000
+                             Check.CheckNumber = CheckNumber
+                             MainWindowTests.Find(Of Button)(Screen, "cmdSave").PerformClick()
+                         End Sub)
+            Assert.Empty(Seen)
+            Assert.Equal(0, Resident.GetPrimaryAccountBalance(Bank))
+            Window.MainForm.DisplayStack.CloseScreen()
 
             ' Received by its check number through the receive dialog: the settlement's amount.
+            Dim SettlementID As Long
             Dim Messages As New List(Of String)
-            Window.OnDialog = ResidentBillingScreenTests.SaveDialog(Of frmReceiveSettlementCheck)(Sub(f) MainWindowTests.Find(Of Control)(f, "txtCheckNumber").Text = "5001", Messages)
+            Window.OnDialog = ResidentBillingScreenTests.SaveDialog(Of frmReceiveSettlementCheck)(Sub(f) MainWindowTests.Find(Of Control)(f, "txtCheckNumber").Text = CheckNumber.ToString, Messages)
             Window.Watch(Sub()
                              ReportScreenTests.ClickMenu(Window.MainForm, "Receive Settlement")
-                             Dim Screen As Control = Window.TopScreen()
-                             Dim Grid As UltraGrid = MainWindowTests.Find(Of UltraGrid)(Screen, "gridTransactions")
-                             Grid.Rows.Cast(Of UltraGridRow).Single(Function(r) CLng(r.Cells("TransactionID").Value) = SettlementID).Selected = True
-                             MainWindowTests.Find(Of Button)(Screen, "cmdSave").PerformClick()
+                             Dim Receive As Control = Window.TopScreen()
+                             Dim Grid As UltraGrid = MainWindowTests.Find(Of UltraGrid)(Receive, "gridTransactions")
+                             Dim Row As UltraGridRow = Grid.Rows.Cast(Of UltraGridRow).Single(Function(r) CLng(r.Cells("ExCheck").Value) = CheckNumber)
+                             SettlementID = CLng(Row.Cells("TransactionID").Value)
+                             Row.Selected = True
+                             MainWindowTests.Find(Of Button)(Receive, "cmdSave").PerformClick()
                          End Sub)
             Assert.Contains("Settlement Received.", Messages)
             Dim Receipts As New TransactionList
             Receipts.DBFind(True, TransactionList.DBFindEnum.ChildTransactions, SettlementID)
-            Assert.Equal(2000, Receipts.Cast(Of Transaction).Single(Function(t) t.Type = Transaction.TransactionType.SettlementReceipt).WriteAmount)
+            Dim Receipt As Transaction = Receipts.Cast(Of Transaction).Single(Function(t) t.Type = Transaction.TransactionType.SettlementReceipt)
+            Assert.Equal(2000, Receipt.WriteAmount)
+            Window.MainForm.DisplayStack.CloseScreen()
+
+            ' The history lists both, the receipt from the drawer's bank.
+            Window.OnDialog = ReportScreenTests.Record(Seen)
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Settlement History"))
+            Assert.Empty(Seen)
+            Dim History As UltraGrid = MainWindowTests.Find(Of UltraGrid)(Window.TopScreen(), "gridTransactions")
+            Dim Listed As List(Of UltraGridRow) = History.Rows.Cast(Of UltraGridRow).Where(Function(r) Not r.Hidden).ToList
+            Assert.Contains(Listed, Function(r) CLng(r.Cells("TransactionID").Value) = SettlementID)
+            Assert.Equal("From: " & Globals.GlobalSettings.BankAccountsAll.Find(BankAccountList.FindEnum.ByID, Bank).AccountName, Listed.Single(Function(r) CLng(r.Cells("TransactionID").Value) = Receipt.TransactionID).Cells("SourceDestination").Text)
         Finally
+            Threading.Thread.CurrentThread.CurrentCulture = SavedCulture
+            Globals.GlobalSettings.UserOptions.SweepEntityID = SavedSweep
             Window.Close()
         End Try
     End Sub

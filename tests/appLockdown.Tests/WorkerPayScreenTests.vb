@@ -88,10 +88,11 @@ Public Class WorkerPayScreenTests
 
     ''' <summary>
     ''' The job assignment kiosk (-JOBASSIGNKIOSK) opens on the day's assignments of its station
-    ''' with none shown until a job is scanned: every row is hidden, the current one too.
+    ''' with none shown until a job is scanned: every row is hidden, the current one too. A pay
+    ''' grade's scan then a resident's checks the resident in, shown named and working.
     ''' </summary>
     <Fact>
-    Public Sub TheJobAssignmentKioskOpensWithTheDaysAssignmentsHidden()
+    Public Sub TheJobAssignmentKioskChecksInTheScannedResidentsOfTheScannedJob()
         Dim Facility As Integer = Globals.GlobalSettings.CurrentFacility.FacilityID
         Dim Worker As FinancialEntity = OpenSite.OpenEntity("JAK" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 0)
         Dim Job As ResidentWorkerJob = New ResidentWorkerJobList().NewResidentWorkerJob
@@ -106,6 +107,7 @@ Public Class WorkerPayScreenTests
         Grade.DBNew()
         Dim Assignment As JobAssignment = Worker.CreateJobAssignment(Job, Grade, Facility)
         Assignment.DBNew(Nothing)
+        Dim Newcomer As FinancialEntity = OpenSite.OpenEntity(New Random().Next(10000000, 99999999).ToString, FinancialEntity.EntityGroupEnum.Resident, 0)
 
         Dim Kiosk As New frmJobAssignmentKioskMain
         Dim Window As New ScreenEntries
@@ -118,6 +120,17 @@ Public Class WorkerPayScreenTests
             Dim Rows As List(Of UltraGridRow) = Enumerable.Range(0, Grid.Rows.Count).Select(Function(i) Grid.Rows(i)).ToList
             Assert.Contains(Rows, Function(r) CInt(r.Cells("JobAssignmentID").Value) = Assignment.JobAssignmentID)
             Assert.All(Rows, Sub(r) Assert.True(r.Hidden))
+            Dim Box As TextBox = MainWindowTests.Find(Of TextBox)(Kiosk, "txtBarcode")
+            For Each Scan As String In {"PG" & Grade.PayGradeID, Newcomer.ResidentIDString}
+                Box.Text = Scan
+                Window.Watch(Sub() GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Box, {New KeyPressEventArgs(ChrW(Keys.Enter))}))
+            Next
+            Assert.Empty(Seen)
+            Assert.Equal("KITCHEN: COOK", MainWindowTests.Find(Of Control)(Kiosk, "lblModeText").Text)
+            Dim Shown As UltraGridRow = Enumerable.Range(0, Grid.Rows.Count).Select(Function(i) Grid.Rows(i)).Single(Function(r) CInt(r.Cells("EntityID").Value) = Newcomer.EntityID)
+            Assert.False(Shown.Hidden)
+            Assert.Equal("Working", CStr(Shown.Cells("JobStatus").Value))
+            Assert.EndsWith(": " & Newcomer.ResidentIDString, CStr(Shown.Cells("ResidentName").Value))
         Finally
             Kiosk.Dispose()
             Window.Close()
