@@ -73,14 +73,17 @@ Public Class OmrScanTests
         Dim SavedFund As Long = Globals.GlobalSettings.UserOptions.DefaultSaleEntityID, SavedCustomer As Long = Globals.GlobalSettings.UserOptions.OnsiteCustomerID
         Dim SavedConfigured As Boolean = Globals.GlobalSettings.UserOptions.ScannerConfigured
         Dim SharedFolder As String = Globals.GlobalSettings.StationConfig.SharedFolder
-        ' The scanning application's file, which the scan copies to the shared folder when absent.
+        ' The scanning application's file, which the build ships beside Lockdown.exe and the scan
+        ' copies to the shared folder when absent; from the program's folder, which under the test
+        ' runner is the runner's, so the test copies it.
         Dim Application As String = Path.Combine(SharedFolder, "z" & Globals.GlobalSettings.UserOptions.ScanApplication.ToString.PadLeft(3, "0"c) & ".sds")
+        Dim Shipped As String = Path.Combine(Path.GetDirectoryName(GetType(Form1).Assembly.Location), Path.GetFileName(Application))
         Dim MadeApplication As Boolean = Not File.Exists(Application)
         Dim Window As ScreenEntries = Nothing
         Try
             Dim Product As Product = Nothing
             Dim Resident As FinancialEntity = NewResidentAndProduct(Product)
-            If MadeApplication Then File.WriteAllText(Application, "")
+            File.Copy(Shipped, Application, True)
             ' The scanner was configured from the options, and the sheet waits in its hopper.
             Globals.GlobalSettings.UserOptions.ScannerConfigured = True
             modScan.myScanMgr = Nothing
