@@ -458,24 +458,6 @@ Partial Module modReports
         ShowTitled(Destination, Report, "Sales Tax", CustomersTitle(Customers) & " " & StartDate.ToShortDateString & " to " & EndDate.ToShortDateString)
     End Sub
 
-    ''' <summary>The product's transactions at the location in the period with its stock on hand after each, found as RunInventoryTransDetailReport finds them.</summary>
-    Public Sub RunInventoryTransExtraLastCostReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Product As Product, ByVal Location As FinancialEntity, ByVal dtStart As Date, ByVal dtEnd As Date)
-        Dim Journal As New JournalList
-        Dim Accounts As AccountList = Product.LoadAccounts(Location.EntityID)
-        Dim OnHand As Account = Accounts.Find(AccountList.AccountType.INVENTORY_QTY_ONHAND, Location, Nothing, Product.ProductID)
-        Dim Adjustments As Account = Accounts.Find(AccountList.AccountType.INVENTORY_QTY_ADJUSTMENTS, Location, Nothing, Product.ProductID)
-        If OnHand IsNot Nothing Then
-            Journal.DBFind(True, JournalList.DBFindEnum.ByAccountID, OnHand.AccountID)
-            If Adjustments IsNot Nothing Then Journal.DBFind(False, JournalList.DBFindEnum.ByAccountID, Adjustments.AccountID)
-        End If
-        Dim Transactions As New TransactionList
-        Transactions.DBFind(TransactionList.DBFindEnum.ByProductID_ALL, Product.ProductID, 0, dtStart, dtEnd)
-        Transactions.ActivateFilter("InventoryID = " & Location.InventoryID, "DatePosted DESC, TransactionID DESC")
-        Dim Report As New rptINVTransExtraLastCost With {.Product = Product, .Journal = Journal, .AccountType = AccountList.AccountType.INVENTORY_QTY_ONHAND}
-        Report.Transactions = Transactions
-        ShowTitled(Destination, Report, "Inventory Item Details", TransactionSubtitle(dtStart, dtEnd))
-    End Sub
-
     ''' <summary>
     ''' The cost of the goods the site's onsite customer (its own commissary) sold from the
     ''' location in the period, by product group.

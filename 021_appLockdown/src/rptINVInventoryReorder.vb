@@ -135,6 +135,9 @@ Public Class rptINVInventoryReorder
             Else
                 Detail.Visible = False
             End If
+        ElseIf _Product IsNot Nothing Then
+            ' A product not stocked at the locations is not listed.
+            Detail.Visible = False
         End If
     End Sub
     Private Sub rptTransactions_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs) Handles Me.FetchData

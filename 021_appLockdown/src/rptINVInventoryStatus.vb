@@ -116,12 +116,13 @@ Partial Public Class rptINVInventoryStatus
 
     Shade = Not Shade
 
-    ' Shading toggles before these exits, so rows alternate even when one gets no text.
+    ' Shading toggles before these exits, also for a product that is not listed.
     If _Product Is Nothing Then Exit Sub
 
-    ' Only products found in the inventories set through Inventories get their code, description
-    ' and status filled in.
+    ' Only products found in the inventories set through Inventories are listed, with their code,
+    ' description and status.
     _InvProduct = _InventoryProducts.Find(InventoryProductList.FindEnum.ByProductID, _Product.ProductID)
+    Detail.Visible = _InvProduct IsNot Nothing
     If _InvProduct Is Nothing Then Exit Sub
 
     lblCode.Text = _Product.OrderCode

@@ -62,15 +62,13 @@ Public Class ucINVPrinting
 
         _StartDate = CDate(dtStartDate.Value).Date
         _EndDate = MaxDayDate(CDate(dtEndDate.Value))
+        Dim Locations As New FinancialEntityList
+        Locations.AddRow(Location.DataRow)
 
         If chkInventoryStatus.Checked Then RunInventoryStatusReport(Destination, Location)
         If chkOutOfStock.Checked Then RunOutOfStockReport(Destination)
         If chkInventoryAnalysis.Checked Then RunInventoryAnalysisReport(Destination, Location, _StartDate, _EndDate)
-        If chkInventoryAnalysisTotals.Checked Then
-            Dim Locations As New FinancialEntityList
-            Locations.AddRow(Location.DataRow)
-            RunInventoryAnalysisTotalsReport(Destination, InventoryListType.AllNonKitProducts, Locations, _StartDate, _EndDate)
-        End If
+        If chkInventoryAnalysisTotals.Checked Then RunInventoryAnalysisTotalsReport(Destination, InventoryListType.AllNonKitProducts, Locations, _StartDate, _EndDate)
         If chkInventoryReorder.Checked Then RunInventoryReorderReport(Destination, Location)
         If chkStockLocations.Checked Then RunStockLocationsReport(Destination, Location)
         If chkBinLocations.Checked Then RunBinLocationsReport(Destination, Location)
@@ -98,7 +96,7 @@ Public Class ucINVPrinting
                 MsgBox("Please select a product first.")
                 Return
             End If
-            If chkItemDetails.Checked Then RunInventoryTransExtraLastCostReport(Destination, Product, Location, _StartDate, _EndDate)
+            If chkItemDetails.Checked Then RunInventoryTransDetailReport(Destination, Product, Location, AccountList.AccountType.INVENTORY_QTY_ONHAND, _StartDate, _EndDate, Locations)
             If chkCustomerItemPrice.Checked Then RunINVCustomerItemPriceReport(Destination, Product)
         End If
     End Sub

@@ -75,14 +75,15 @@ Namespace GrapeCity.ActiveReports.Document
             Public Text As String
         End Class
 
-        ''' <summary>Rows of cells: items whose tops lie within a fifth of an inch of a row's first
-        ''' item share that row; a gap of more than a third of an inch leaves one empty row.</summary>
+        ''' <summary>Rows of cells: items whose tops lie within half the height of a row's first item
+        ''' (at most a fifth of an inch) share that row, so sections shorter than a fifth of an inch
+        ''' keep their own rows; a gap of more than a third of an inch leaves one empty row.</summary>
         Function Rows(page As Page) As List(Of List(Of Cell))
             Dim result As New List(Of List(Of Cell))
             Dim texts = page.Items.Where(Function(i) i.Kind = PageItemKind.Text AndAlso i.Text.Trim().Length > 0).OrderBy(Function(i) i.Bounds.Y).ToList()
             Dim groups As New List(Of List(Of PageItem))
             For Each it In texts
-                If groups.Count = 0 OrElse it.Bounds.Y - groups.Last()(0).Bounds.Y >= 1 / RowsPerInch Then groups.Add(New List(Of PageItem))
+                If groups.Count = 0 OrElse it.Bounds.Y - groups.Last()(0).Bounds.Y >= If(groups.Last()(0).Bounds.Height > 0, Math.Min(1 / RowsPerInch, groups.Last()(0).Bounds.Height / 2), 1 / RowsPerInch) Then groups.Add(New List(Of PageItem))
                 groups.Last().Add(it)
             Next
             For g = 0 To groups.Count - 1

@@ -33,7 +33,11 @@ Public Class InventoryScreenTests
         End Try
     End Sub
 
-    ''' <summary>Two products stocked at a new location: the reorder report of Inventory › Reports lists them with their stock.</summary>
+    ''' <summary>
+    ''' Two products stocked at a new location, a third made since (not stocked there): Inventory ›
+    ''' Reports lists each stocked product once, a line each, on the reorder and status reports, and
+    ''' the item details of the first show its stock on hand after its receipt.
+    ''' </summary>
     <Fact>
     Public Sub InventoryReportsListTheProductsStockedAtTheLocation()
         Dim Name As String = "IR" & Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
@@ -44,13 +48,16 @@ Public Class InventoryScreenTests
         Location.OpenEntity(Globals.GlobalSettings.Database, 0L, Transaction.AddTypeEnum.Normal, "", False, Now, Now, "", 0L, 0L, False)
         Dim Stock As New InventoryDetailList
         Dim Code As Integer = New Random().Next(100000, 900000)
-        For i As Integer = 0 To 1
+        Dim Soap As Product = Nothing
+        For i As Integer = 0 To 2
             Dim p As Product = New ProductList().NewProduct
             p.OrderCode = Code + i
-            p.ShortDescription = {"SOAP ", "COMB "}(i) & Name
+            p.ShortDescription = {"SOAP ", "ELSEWHERE ", "COMB "}(i) & Name
             p.IsActive = True
             p.GroupID = Globals.GlobalSettings.SiteProductGroups(0).GroupID
             p.DBNew()
+            If i = 0 Then Soap = p
+            If i = 1 Then Continue For
             Dim ip As InventoryProduct = New InventoryProductList().NewInventoryProduct
             ip.ProductID = p.ProductID
             ip.InventoryID = Location.EntityID
@@ -66,14 +73,26 @@ Public Class InventoryScreenTests
 
         Dim Window As New ScreenEntries
         Try
-            Window.Watch(Sub() ScreenEntries.ClickItem(Window.MainForm, MainWindowTests.Find(Of Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar)(Window.MainForm, "UltraExplorerBar1"), "InventoryReports"))
-            Dim Screen As Control = Window.TopScreen()
-            Dim Locations As Infragistics.Win.UltraWinEditors.UltraComboEditor = MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(Screen, "cmbInventoryLocations")
-            Locations.SelectedIndex = Enumerable.Range(0, Locations.Items.Count).First(Function(i) CType(Locations.Items(i).DataValue, FinancialEntity).EntityID = Location.EntityID)
-            MainWindowTests.Find(Of CheckBox)(Screen, "chkInventoryReorder").Checked = True
-            Window.Watch(Sub() MainWindowTests.Find(Of Button)(Screen, "cmdView").PerformClick())
-            Dim Text As String = String.Join(" ", MainWindowTests.Find(Of GrapeCity.ActiveReports.Viewer.Win.Viewer)(Window.TopScreen(), "Viewer1").Document.Pages.Select(Function(Page) Page.GetText()))
-            Assert.True(Text Like "*SOAP " & Name & " *17*50*COMB " & Name & " *18*50*", Text)
+            ' Each report's lines of the products, spaces collapsed and the order code left out.
+            Dim Lines As New Dictionary(Of String, String())
+            For Each Report As String In {"chkInventoryReorder", "chkInventoryStatus", "chkItemDetails"}
+                Window.Watch(Sub() ScreenEntries.ClickItem(Window.MainForm, MainWindowTests.Find(Of Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar)(Window.MainForm, "UltraExplorerBar1"), "InventoryReports"))
+                Dim Screen As Control = Window.TopScreen()
+                Dim Locations As Infragistics.Win.UltraWinEditors.UltraComboEditor = MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(Screen, "cmbInventoryLocations")
+                Locations.SelectedIndex = Enumerable.Range(0, Locations.Items.Count).First(Function(i) CType(Locations.Items(i).DataValue, FinancialEntity).EntityID = Location.EntityID)
+                Dim Products As Infragistics.Win.UltraWinEditors.UltraComboEditor = MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(Screen, "cmbProduct")
+                Products.SelectedIndex = Enumerable.Range(0, Products.Items.Count).First(Function(i) CType(Products.Items(i).DataValue, Product).ProductID = Soap.ProductID)
+                MainWindowTests.Find(Of CheckBox)(Screen, Report).Checked = True
+                Window.Watch(Sub() MainWindowTests.Find(Of Button)(Screen, "cmdView").PerformClick())
+                Lines(Report) = MainWindowTests.Find(Of GrapeCity.ActiveReports.Viewer.Win.Viewer)(Window.TopScreen(), "Viewer1").Document.Pages.SelectMany(Function(Page) Page.GetText().Split(CChar(vbLf))) _
+                    .Where(Function(l) (l.Contains(Name) AndAlso Not l.Contains("Store")) OrElse l.Contains("ItemAdj")).Select(Function(l) Text.RegularExpressions.Regex.Replace(l.Trim, "^\d+ +| +(?= )", "")).ToArray
+                While Window.MainForm.DisplayStack.IsDisplayActive
+                    Window.MainForm.DisplayStack.CloseScreen()
+                End While
+            Next
+            Assert.Equal({"SOAP " & Name & " 17 50", "COMB " & Name & " 19 50"}, Lines("chkInventoryReorder"))
+            Assert.Equal({"SOAP " & Name & " Active", "COMB " & Name & " Active"}, Lines("chkInventoryStatus"))
+            Assert.Matches("ItemAdj .* 17 17(\.0+)? 0$", Lines("chkItemDetails").Single(Function(l) l.Contains("ItemAdj")))
         Finally
             Window.Close()
         End Try
