@@ -906,6 +906,13 @@ Public Class ProductPrice
     End Function
 
     ''' <summary>
+    ''' A new row on the onsite price list sets the product's price as an updated one does.
+    ''' </summary>
+    Protected Overrides Sub DBNewPost()
+        DBUpdatePost()
+    End Sub
+
+    ''' <summary>
     ''' Tax rates on a new row always come from the onsite settings, filtered by each taxable flag.
     ''' Any rates set by hand beforehand are overwritten.
     ''' </summary>

@@ -1783,8 +1783,10 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             If _updating > 0 Then _updating -= 1
             ResumeLayout()
             If _updating > 0 Then Return
-            For i As Integer = 0 To Rows.Count - 1
-                WrapRow(MyBase.Rows(i))
+            Dim pending As List(Of DataGridViewRow) = MyBase.Rows.Cast(Of DataGridViewRow).Where(AddressOf _pendingInit.Contains).ToList
+            _pendingInit.Clear()
+            For Each r As DataGridViewRow In pending
+                FireInitializeRow(WrapRow(r), False)
             Next
             Invalidate()
         End Sub

@@ -2,7 +2,7 @@ Imports System.Reflection
 
 ''' <summary>
 ''' The order kiosk (-ORDERKIOSK), which names no customer site: a resident who has identified
-''' orders two products at the site's prices, and Save keeps the preorder.
+''' orders two products at the site's prices, shown on their buttons, and Save keeps the preorder.
 ''' </summary>
 <Collection("Program")>
 Public Class OrderKioskTests
@@ -65,6 +65,7 @@ Public Class OrderKioskTests
                              Next
                          End Sub)
             Assert.Empty(Seen)
+            Assert.Equal({"SOAP   " & MoneyFormat(125), "COMB   " & MoneyFormat(60)}, {Soap, Comb}.Select(Function(p) MainWindowTests.Find(Of Button)(Orders, "btn" & p.ProductID).Text))
             Assert.Equal(MoneyFormat(370), MainWindowTests.Find(Of Control)(Orders, "lblSubtotal").Text)
             Window.Watch(Sub() MainWindowTests.Find(Of Button)(Orders, "cmdSave").PerformClick())
             Dim Saved As New PreorderList
