@@ -823,7 +823,7 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             v.Visible = Not _hidden
             ' The view refuses a width under its minimum, which Infragistics takes.
             If MinWidth > 0 Then v.MinimumWidth = Math.Max(2, Math.Min(MinWidth, 65535))
-            If _width > 0 Then v.Width = Math.Max(_width, v.MinimumWidth)
+            If _width > 0 OrElse v.Width < v.MinimumWidth Then v.Width = Math.Max(_width, v.MinimumWidth)
             Dim grid As UltraGrid = TryCast(v.DataGridView, UltraGrid)
             v.ReadOnly = (_activation <> Activation.AllowEdit) OrElse (grid IsNot Nothing AndAlso grid.DisplayLayout.Override.AllowUpdate = DefaultableBoolean.False AndAlso _style <> ColumnStyle.Button)
             If _format IsNot Nothing Then v.DefaultCellStyle.Format = _format
