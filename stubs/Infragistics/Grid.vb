@@ -823,7 +823,7 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             v.Visible = Not _hidden
             ' The view refuses a width under its minimum, which Infragistics takes.
             If MinWidth > 0 Then v.MinimumWidth = Math.Max(2, Math.Min(MinWidth, 65535))
-            If _width > 0 Then v.Width = Math.Max(_width, v.MinimumWidth)
+            If _width > 0 OrElse v.Width < v.MinimumWidth Then v.Width = Math.Max(_width, v.MinimumWidth)
             Dim grid As UltraGrid = TryCast(v.DataGridView, UltraGrid)
             v.ReadOnly = (_activation <> Activation.AllowEdit) OrElse (grid IsNot Nothing AndAlso grid.DisplayLayout.Override.AllowUpdate = DefaultableBoolean.False AndAlso _style <> ColumnStyle.Button)
             If _format IsNot Nothing Then v.DefaultCellStyle.Format = _format
@@ -1389,6 +1389,7 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             _binding = True
             Try
                 _rowWrappers.Clear()
+                _pendingInit.Clear()
                 If _boundList IsNot Nothing Then RemoveHandler _boundList.ListChanged, AddressOf BoundListChanged
                 _boundList = Nothing
                 MyBase.DataSource = Nothing
@@ -1600,15 +1601,18 @@ Namespace Global.Infragistics.Win.UltraWinGrid
                 w = New UltraGridRow(Me, r)
                 _rowWrappers(r) = w
             End If
+            If _pendingInit.Remove(r) Then FireInitializeRow(w, False)
             Return w
         End Function
+        ''' <summary>Rows bound between BeginUpdate and EndUpdate: as Infragistics, each gets InitializeRow once, when first read or at EndUpdate, so a bind repeated while updating raises it once.</summary>
+        Private ReadOnly _pendingInit As New HashSet(Of DataGridViewRow)
 
         Friend Sub FireInitializeRow(row As UltraGridRow, reInitialize As Boolean)
             RaiseEvent InitializeRow(Me, New InitializeRowEventArgs(row, reInitialize))
         End Sub
         Private Sub InitializeAllRows(reInitialize As Boolean)
             For i As Integer = 0 To Rows.Count - 1
-                FireInitializeRow(Rows(i), reInitialize)
+                If _updating > 0 AndAlso Not reInitialize Then _pendingInit.Add(MyBase.Rows(i)) Else FireInitializeRow(Rows(i), reInitialize)
             Next
         End Sub
 
@@ -1778,7 +1782,13 @@ Namespace Global.Infragistics.Win.UltraWinGrid
         Public Sub EndUpdate()
             If _updating > 0 Then _updating -= 1
             ResumeLayout()
-            If _updating = 0 Then Invalidate()
+            If _updating > 0 Then Return
+            Dim pending As List(Of DataGridViewRow) = MyBase.Rows.Cast(Of DataGridViewRow).Where(AddressOf _pendingInit.Contains).ToList
+            _pendingInit.Clear()
+            For Each r As DataGridViewRow In pending
+                FireInitializeRow(WrapRow(r), False)
+            Next
+            Invalidate()
         End Sub
         Public ReadOnly Property IsUpdating As Boolean
             Get
