@@ -404,9 +404,9 @@ Partial Public Class frmUserOptions
         CloseAndOpen("Fix Mistakes", Sub(Main) Main.ShowFixScreen(Transaction.TransactionType.Add))
     End Sub
 
-    ''' <summary>Commissary tax is refunded with the order credit, which credits an order's items with their taxes.</summary>
+    ''' <summary>Commissary tax is refunded with the order credit, which credits an order's items with their taxes: opened as Credit Orders opens it, on the resident picked.</summary>
     Private Sub cmdTaxRefund_Click(sender As Object, e As EventArgs) Handles cmdTaxRefund.Click
-        CloseAndOpen("order credit", Sub(Main) Main.DisplayStack.ShowScreen(DisplayStack.DisplayScreenEnum.OrderCredit, True))
+        CloseAndOpen("order credit", Sub(Main) Main.ShowOrderCreditScreen())
     End Sub
 
     ''' <summary>Posts an accounting adjustment between two accounts (managers only), asked for as the fee fix asks.</summary>

@@ -81,27 +81,48 @@ Public Class UserOptionsHandlerTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Clicks an options button that closes the options on a screen of the main window, its
+    ''' question answered Yes, and returns the screen on top.
+    ''' </summary>
+    Private Shared Function OpenFromOptions(ByVal Window As ScreenEntries, ByVal Button As String) As Control
+        Dim Clicked As Boolean = False, Waited As Integer = 0
+        Window.OnDialog = Function(f As Form)
+                              If TypeOf f Is frmUserOptions Then
+                                  If Not Clicked Then Clicked = True : f.BeginInvoke(New Action(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.Controls.Find(Button, True).Single(), {EventArgs.Empty})))
+                                  ' Options still open after 3 s are closed.
+                                  Waited += 1
+                                  Return Waited < 20
+                              End If
+                              Dim Yes As Button = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
+                              If Yes IsNot Nothing Then Yes.PerformClick()
+                              Return Yes IsNot Nothing
+                          End Function
+        Window.Watch(Sub() OptionsScreensTests.ClickTool(Window.MainForm, "Options"))
+        Return Window.TopScreen()
+    End Function
+
     <Fact>
     Public Sub VoidReceiptOpensFixMistakesOnMoneyReceipts()
         Dim Window As New ScreenEntries
         Try
-            ' The options' Void Receipt button, its question answered Yes: the options close on the
-            ' Fix Mistakes screen listing money receipts.
-            Dim Clicked As Boolean = False, Waited As Integer = 0
-            Window.OnDialog = Function(f As Form)
-                                  If TypeOf f Is frmUserOptions Then
-                                      If Not Clicked Then Clicked = True : f.BeginInvoke(New Action(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.Controls.Find("cmdVoidReceipt", True).Single(), {EventArgs.Empty})))
-                                      ' Options still open after 3 s are closed.
-                                      Waited += 1
-                                      Return Waited < 20
-                                  End If
-                                  Dim Yes As Button = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
-                                  If Yes IsNot Nothing Then Yes.PerformClick()
-                                  Return Yes IsNot Nothing
-                              End Function
-            Window.Watch(Sub() OptionsScreensTests.ClickTool(Window.MainForm, "Options"))
-            Dim Fix As ucVoidTransaction = DirectCast(Window.TopScreen(), ucVoidTransaction)
+            Dim Fix As ucVoidTransaction = DirectCast(OpenFromOptions(Window, "cmdVoidReceipt"), ucVoidTransaction)
             Assert.True(Fix.DisplayMoneyReceipts AndAlso Not Fix.DisplayChecks)
+        Finally
+            Window.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TaxRefundOpensTheOrderCreditOfTheResidentPicked()
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("TAX" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 0)
+        Dim Window As New ScreenEntries
+        Try
+            ' The resident list of Credit Orders; the resident picked opens the order credit on them.
+            Dim Residents As ucResidentOrders = Assert.IsType(Of ucResidentOrders)(OpenFromOptions(Window, "cmdTaxRefund"))
+            Assert.True(Residents.IsCredit)
+            Window.Watch(Sub() Residents.GetType.GetMethod("UcAccountFind1_ResidentSelected", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Residents, {Resident, True}))
+            Assert.Equal(Resident.EntityID, Assert.IsType(Of ucOrderCredit)(Window.TopScreen()).Resident.EntityID)
         Finally
             Window.Close()
         End Try
