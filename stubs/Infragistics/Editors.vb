@@ -191,6 +191,17 @@ Namespace Global.Infragistics.Win.UltraWinEditors
                 End If
             End Set
         End Property
+        ''' <summary>The selected part of the text; text that so names an item selects the item, as the editor matches its text to its list.</summary>
+        Public Shadows Property SelectedText As String
+            Get
+                Return MyBase.SelectedText
+            End Get
+            Set(value As String)
+                If MyBase.DropDownStyle <> ComboBoxStyle.DropDownList Then MyBase.SelectedText = value : value = Text
+                Dim it As ValueListItem = _items.ToArray().FirstOrDefault(Function(i) String.Equals(i.DisplayText, value, StringComparison.CurrentCultureIgnoreCase))
+                If it IsNot Nothing Then MyBase.SelectedItem = it
+            End Set
+        End Property
         Public Property Nullable As Boolean = True
         Public Property [ReadOnly] As Boolean
             Get

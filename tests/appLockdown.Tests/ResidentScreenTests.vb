@@ -120,31 +120,41 @@ Public Class ResidentScreenTests
         End Try
     End Sub
 
-    <Fact>
-    Public Sub AdminLogsInToANewSiteAndOpensTheResidentScreenWithNoAccessToken()
-        ' A site made as Admin Options' New Site makes it, then opened and logged into as ADMIN
-        ' (password SERVICE) as the program's start does, in a state of its own.
+    ''' <summary>
+    ''' Runs the work on a site made as Admin Options' New Site makes it, then opened and logged into
+    ''' as ADMIN (password SERVICE) as the program's start does, in a state of its own.
+    ''' </summary>
+    Friend Shared Sub OnANewSite(ByVal Name As String, ByVal Work As Action)
         Dim Program As Globals = Globals.GlobalSettings
         Dim NewSite As Site = New SiteList().NewSite
-        NewSite.Name = "NEW SITE"
+        NewSite.Name = Name
         NewSite.DBNew(Program.SiteDatabase)
         Globals.InitGlobalSettings()
         Globals.GlobalSettings.StationConfig = Program.StationConfig
         Globals.GlobalSettings.SiteDatabase = Program.SiteDatabase
         Globals.GlobalSettings.SiteRegistry = Program.SiteRegistry
-        Dim Window As ScreenEntries = Nothing
         Try
             Dim Initializer As New DatabaseInitializer
             Initializer.InitializeSite(NewSite, Update.ProcessTypes.Unspecified, "", True)
             Assert.True(Initializer.LoginUser(NewSite, "ADMIN", "SERVICE"))
-            Assert.Equal("", Globals.GlobalSettings.UserOptions.LockdownTransferAccessToken)
-            Window = New ScreenEntries
-            Dim Shown As String = Window.Click("E", "EditInmate")
-            Assert.True(Shown = "ucInmate", Shown & " " & Window.WhyNot("ucInmate"))
+            Work()
         Finally
-            If Window IsNot Nothing Then Window.Close()
             Globals.GlobalSettings = Program
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub AdminLogsInToANewSiteAndOpensTheResidentScreenWithNoAccessToken()
+        OnANewSite("NEW SITE", Sub()
+                                   Assert.Equal("", Globals.GlobalSettings.UserOptions.LockdownTransferAccessToken)
+                                   Dim Window As New ScreenEntries
+                                   Try
+                                       Dim Shown As String = Window.Click("E", "EditInmate")
+                                       Assert.True(Shown = "ucInmate", Shown & " " & Window.WhyNot("ucInmate"))
+                                   Finally
+                                       Window.Close()
+                                   End Try
+                               End Sub)
     End Sub
 
 End Class

@@ -128,4 +128,45 @@ Public Class UserOptionsHandlerTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ResetAllInmatePinsGivesEachResidentANewPin()
+        ' On a site of its own: the reset stops at a resident whose ID is not a number, as the
+        ' program numbers them and the other tests' residents are not.
+        ResidentScreenTests.OnANewSite("PIN SITE",
+            Sub()
+                Dim Residents As FinancialEntity() = {OpenSite.OpenEntity("5001", FinancialEntity.EntityGroupEnum.Resident, 0), OpenSite.OpenEntity("5002", FinancialEntity.EntityGroupEnum.Resident, 0)}
+                Dim Window As New ScreenEntries
+                Dim Seen As New List(Of String)
+                Dim Stage As Integer = 0, Ticks As Integer = 0
+                Dim Click As Action(Of Form, String) = Sub(f, Name) f.BeginInvoke(New Action(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.Controls.Find(Name, True).Single(), {EventArgs.Empty})))
+                ' Options › Reset All Inmate PINs, in the standard mode it opens in, with random PINs;
+                ' the message that ends the reset is kept, then both dialogs close (after 6 s without it too).
+                Window.OnDialog = Function(f As Form)
+                                      Ticks += 1
+                                      If TypeOf f Is frmUserOptions Then
+                                          If Stage = 0 Then Stage = 1 : Click(f, "lnkResetAllInmatePins")
+                                      ElseIf TypeOf f Is frmResetPINs Then
+                                          If Stage = 1 Then Stage = 2 : DirectCast(f.Controls.Find("chkForceRandom", True).Single(), CheckBox).Checked = True : Click(f, "cmdReset")
+                                      Else
+                                          Stage = 3
+                                          Return ReportScreenTests.Record(Seen)(f)
+                                      End If
+                                      Return Stage < 3 AndAlso Ticks < 80
+                                  End Function
+                Try
+                    Window.Watch(Sub() OptionsScreensTests.ClickTool(Window.MainForm, "Options"))
+                Finally
+                    GetType(Form1).Assembly.GetType("appLockdown.modWait").GetMethod("CloseWait").Invoke(Nothing, Nothing)
+                    Window.Close()
+                End Try
+                ' The message shows once the wait window is closed.
+                Assert.Equal({"MessageBoxForm [All passcodes for active residents have been reset.]"}, Seen)
+                For Each Resident As FinancialEntity In Residents
+                    Dim Saved As New FinancialEntityList
+                    Saved.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Resident.EntityID)
+                    Assert.True(Saved(0).PhonePassword >= Globals.GlobalSettings.UserOptions.MinimumPasscode AndAlso Saved(0).PhonePassword > 0, Resident.ResidentIDString & ": " & Saved(0).PhonePassword)
+                Next
+            End Sub)
+    End Sub
+
 End Class
