@@ -81,7 +81,8 @@ Public Class TFOrderIO
 		stdCommissaryFormat1 = 63
 		stdNewShortFormat = 64
 		stdPrevatekFormat = 65
-		stdProductOrderCashless = 66
+		' The options' "Cashless" export format: the cashless format the service's product import reads as CASHLESS.
+		stdProductOrderCashless = CASHLESS
 		stdShortFormat = 67
 		stdSyvoniaFormat = 68
 		stdTfAlternateFormat = 69

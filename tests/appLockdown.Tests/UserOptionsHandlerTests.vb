@@ -60,7 +60,7 @@ Public Class UserOptionsHandlerTests
                     Assert.True(Find("ucMinDebt").Enabled)
 
                     ' Tax by subtotal and commissary collection exclude each other; the collection report's
-                    ' SSN column shows SSNs or locations; the cashless import settings serve the cashless formats.
+                    ' SSN column shows SSNs or locations; the cashless import settings serve the Cashless format.
                     ' (These two follow CheckStateChanged, which a click raises, as the user's does.)
                     Dim Tick As Action(Of String, Boolean) = Sub(Name, Value) If Box(Name).Checked <> Value Then GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Box(Name), {EventArgs.Empty})
                     For Each Switch As Boolean In {True, False}
@@ -72,8 +72,7 @@ Public Class UserOptionsHandlerTests
                     Dim Export As Infragistics.Win.UltraWinEditors.UltraComboEditor = DirectCast(Find("cmbExportFormat"), Infragistics.Win.UltraWinEditors.UltraComboEditor)
                     For Index As Integer = 0 To Export.Items.Count - 1
                         Export.SelectedIndex = Index
-                        Dim Format As Integer = CInt(Export.Items(Index).DataValue)
-                        Assert.True(Find("lblConfigureCashlessProductImport").Enabled = (Format = TFOrderIO.OrderFormatEnum.CASHLESS OrElse Format = TFOrderIO.OrderFormatEnum.CashlessDrIS_DEF), "export format " & Format)
+                        Assert.True(Find("lblConfigureCashlessProductImport").Enabled = (Export.Items(Index).DisplayText = "Cashless"), "export format " & Export.Items(Index).DisplayText)
                     Next
                 End Sub))
         Finally
