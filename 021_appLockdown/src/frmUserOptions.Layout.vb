@@ -51,8 +51,10 @@ Label1 txtSignatureLine1
 Label2 txtSignatureLine2
 Label3 txtSignatureLine3
 Label4 txtSignatureVerbiage")
+        ' The template's check button stands on a row of its own, captioned, apart from its browse button.
         Place(pnlPosPayTemplate, Nothing, Nothing, "
-UltraLabel13 txtPositivePayTemplate cmdPosPayTempPath btnValidatePosPay")
+UltraLabel13 txtPositivePayTemplate cmdPosPayTempPath
+btnValidatePosPay")
         Place(UltraTabPageControl1, "General", "General", "
 cmdDiagnose
 chkDisplayTransactionFade

@@ -153,6 +153,38 @@ Public Class OptionsScreensTests
     End Sub
 
     <Fact>
+    Public Sub AdminOptionsSaveToTheirEndWithoutAnError()
+        Dim Options As UserOptions = Globals.GlobalSettings.UserOptions
+        Dim Before As Boolean = Options.PostingDetailExportEnabled
+        Dim Format As TFOrderIO.OrderFormatEnum = Options.DefaultOnsiteInvExportFormat
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Dim Saved As Boolean = False, Waited As Integer = 0
+        ' Saved as its Save button does; the saved dialog closes itself (one still open after 3 s is
+        ' closed), any other dialog (an error box) is kept and closed.
+        Window.OnDialog = Function(f As Form)
+                              If Not TypeOf f Is frmAdminOptions Then Return ReportScreenTests.Record(Seen)(f)
+                              If Not Saved Then
+                                  Saved = True
+                                  f.Controls.Find("chkExportPostingDetails", True).OfType(Of CheckBox).First().Checked = Not Before
+                                  f.BeginInvoke(New Action(AddressOf f.Controls.Find("cmdSave", True).OfType(Of Button).First().PerformClick))
+                              End If
+                              Waited += 1
+                              Return Waited < 20
+                          End Function
+        Try
+            Window.Watch(Sub() ClickTool(Window.MainForm, "DatabaseOptions"))
+            Assert.Empty(Seen)
+            ' An option the save reaches last is read back; the onsite export format the form showed is kept.
+            Assert.Equal(Not Before, Options.PostingDetailExportEnabled)
+            Assert.Equal(Format, Options.DefaultOnsiteInvExportFormat)
+        Finally
+            Options.PostingDetailExportEnabled = Before
+            Window.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub EachProgramAndHelpEntryOpensItsScreen()
         Dim Window As New ScreenEntries
         Try

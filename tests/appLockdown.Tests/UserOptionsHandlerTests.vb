@@ -168,4 +168,47 @@ Public Class UserOptionsHandlerTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub PositivePayTemplateIsBrowsedForAndValidated()
+        Dim Template As String = Path.Combine(Globals.GlobalSettings.StationConfig.SharedFolder, "PosPayTemplate.xml")
+        File.WriteAllText(Template, "<GenericPositivePay CheckOrder=""ASC""><Data><DataNode HardCode=""CHK""/></Data></GenericPositivePay>")
+        Globals.GlobalSettings.UserOptions.UseSecureFileDialog = True
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Dim Stage As Integer = 0, Ticks As Integer = 0, Caption As String = ""
+        Dim Click As Action(Of Form, String) = Sub(f, Name) f.BeginInvoke(New Action(AddressOf DirectCast(f.Controls.Find(Name, True).Single(), Button).PerformClick))
+        ' The Template format shows the template's row; its browse button picks the file in the
+        ' program's file dialog, its Validate button checks the file and says so.
+        Window.OnDialog = Function(f As Form)
+                              Ticks += 1
+                              If TypeOf f Is frmUserOptions AndAlso Stage = 0 Then
+                                  Stage = 1
+                                  Dim Format As Infragistics.Win.UltraWinEditors.UltraComboEditor = DirectCast(f.Controls.Find("cmbPositivePay", True).Single(), Infragistics.Win.UltraWinEditors.UltraComboEditor)
+                                  Format.SelectedItem = Format.Items.Cast(Of Infragistics.Win.ValueListItem).First(Function(i) CInt(i.DataValue) = TFFileIOBase.PositivePayFormats.Template)
+                                  Dim Tabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = DirectCast(f.Controls.Find("UltraTabControl1", True).Single(), Infragistics.Win.UltraWinTabControl.UltraTabControl)
+                                  Tabs.SelectedTab = Tabs.Tabs("Checks")
+                                  Click(f, "cmdPosPayTempPath")
+                              ElseIf TypeOf f Is frmSecureFileExplorer Then
+                                  f.Controls.OfType(Of TextBox).Single().Text = "PosPayTemplate.xml"
+                                  f.AcceptButton.PerformClick()
+                              ElseIf TypeOf f Is frmUserOptions AndAlso Stage = 1 AndAlso f.Controls.Find("txtPositivePayTemplate", True).Single().Text = Template Then
+                                  Stage = 2
+                                  Caption = f.Controls.Find("btnValidatePosPay", True).Single().Text
+                                  Click(f, "btnValidatePosPay")
+                              ElseIf Not TypeOf f Is frmUserOptions Then
+                                  Stage = 3
+                                  Return ReportScreenTests.Record(Seen)(f)
+                              End If
+                              Return Stage < 3 AndAlso Ticks < 40
+                          End Function
+        Try
+            Window.Watch(Sub() OptionsScreensTests.ClickTool(Window.MainForm, "Options"))
+        Finally
+            Globals.GlobalSettings.UserOptions.UseSecureFileDialog = False
+            Window.Close()
+        End Try
+        Assert.Equal("Validate Pos Pay", Caption)
+        Assert.Equal({"MessageBoxForm [The positive pay template is valid.]"}, Seen)
+    End Sub
+
 End Class
