@@ -6,8 +6,9 @@ Imports Visits = libLockdown.VisitationLogService
 ''' <summary>
 ''' A visit voided through the visitor screen's Fix Visit task (against the visitation log stand-in,
 ''' stubs/VisitationLogService, reached through the VisitationLogEndpoint option), a nonresident
-''' bond recorded through its dialog from the main window's menu, and paid bonds swept to their
-''' agency by the bond sweep and the advanced bond sweep.
+''' bond recorded through its dialog from the main window's menu, a resident's bond entered with
+''' the resident screen's New Bond, and paid bonds swept to their agency by the bond sweep and the
+''' advanced bond sweep.
 ''' </summary>
 <Collection("Program")>
 Public Class VisitAndBondTests
@@ -235,6 +236,60 @@ Public Class VisitAndBondTests
         Dim Check As Transaction = Sweep(True, Agency, BondID)
         Assert.Equal(Agency.EntityID, Check.PrimaryEntityID)
         Assert.Equal(50000L, CLng(Check.WriteAmount))
+    End Sub
+
+    <Fact>
+    Public Sub ABondSavedFromNewBondShowsOnTheResidentsBondsTab()
+        Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+        Dim Agency As FinancialEntity = NewAgency(Tag)
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("BND" & Tag, FinancialEntity.EntityGroupEnum.Resident, 0)
+        ' The Bonds tab shows with the bond options; its total reads money in the English (US)
+        ' culture the program starts with.
+        Dim Saved As Boolean = Globals.GlobalSettings.UserOptions.BondOptionsEnabled
+        Dim Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Globals.GlobalSettings.UserOptions.BondOptionsEnabled = True
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Dim Filled As Boolean = False, Tries As Integer = 0
+        Try
+            ScreenEntries.ClickItem(Window.MainForm, MainWindowTests.Find(Of UltraExplorerBar)(Window.MainForm, "UltraExplorerBar1"), "EditInmate")
+            Dim Screen As ucInmate = DirectCast(Window.TopScreen(), ucInmate)
+            GetType(ucInmate).GetMethod("UcInmateFindDropdown1_InmateSelected", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Screen, {Resident, True})
+            Dim Tabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = MainWindowTests.Find(Of Infragistics.Win.UltraWinTabControl.UltraTabControl)(Screen, "UltraTabControl1")
+            Tabs.SelectedTab = Tabs.Tabs("Bonds")
+            ' New Bond's dialog: the agency picked once its list has loaded, a $1,500.00 bond with
+            ' its case number and dates, saved as its Save button does.
+            Window.OnDialog = Function(f As Form)
+                                  If TypeOf f Is frmBondEdit AndAlso Not Filled Then
+                                      Dim Agencies As ucAccountFind = CType(Part(f, "afCounty"), ucAccountFind)
+                                      Dim Item As Infragistics.Win.ValueListItem = Agencies.Items.Cast(Of Infragistics.Win.ValueListItem).FirstOrDefault(Function(i) CType(i.DataValue, FinancialEntity).EntityID = Agency.EntityID)
+                                      Tries += 1
+                                      If Item Is Nothing Then Return Tries < 30
+                                      If Agencies.SelectedItem IsNot Item Then Agencies.SelectedItem = Item
+                                      If f.GetType.GetField("_BondFund", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f) Is Nothing Then Return Tries < 30
+                                      Filled = True
+                                      Part(f, "txtCaseNumber").Text = "CASE-" & Tag
+                                      Part(f, "nmAmount").Value = 150000
+                                      Part(f, "dtCourtDate").Value = Today.AddDays(30)
+                                      Part(f, "dtOffenseDate").Value = Today.AddDays(-1)
+                                      f.BeginInvoke(New Action(Sub() Handler(f, "cmdSave_Click")))
+                                      Return True
+                                  End If
+                                  Return ReportScreenTests.Record(Seen)(f)
+                              End Function
+            Window.Watch(Sub() Handler(Screen, "cmdNewBond_Click"))
+            ' The bond shows in the open bonds and in all bonds.
+            Dim Grid As UltraGrid = CType(Part(Screen, "gridBonds"), UltraGrid)
+            Dim Shown As Func(Of Boolean) = Function() Grid.Rows.Cast(Of UltraGridRow).Any(Function(r) CLng(r.Cells("WriteAmount").Value) = 150000)
+            Assert.True(Filled AndAlso Shown(), String.Join(vbLf, Seen))
+            Window.Watch(Sub() Handler(Screen, "cmdShowAllBonds_Click"))
+            Assert.True(Shown(), String.Join(vbLf, Seen))
+        Finally
+            Window.Close()
+            Threading.Thread.CurrentThread.CurrentCulture = Culture
+            Globals.GlobalSettings.UserOptions.BondOptionsEnabled = Saved
+        End Try
     End Sub
 
 End Class
