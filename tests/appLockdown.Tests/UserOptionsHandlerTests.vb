@@ -60,7 +60,7 @@ Public Class UserOptionsHandlerTests
                     Assert.True(Find("ucMinDebt").Enabled)
 
                     ' Tax by subtotal and commissary collection exclude each other; the collection report's
-                    ' SSN column shows SSNs or locations; the cashless import settings serve the cashless formats.
+                    ' SSN column shows SSNs or locations; the cashless import settings serve the Cashless format.
                     ' (These two follow CheckStateChanged, which a click raises, as the user's does.)
                     Dim Tick As Action(Of String, Boolean) = Sub(Name, Value) If Box(Name).Checked <> Value Then GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Box(Name), {EventArgs.Empty})
                     For Each Switch As Boolean In {True, False}
@@ -72,8 +72,7 @@ Public Class UserOptionsHandlerTests
                     Dim Export As Infragistics.Win.UltraWinEditors.UltraComboEditor = DirectCast(Find("cmbExportFormat"), Infragistics.Win.UltraWinEditors.UltraComboEditor)
                     For Index As Integer = 0 To Export.Items.Count - 1
                         Export.SelectedIndex = Index
-                        Dim Format As Integer = CInt(Export.Items(Index).DataValue)
-                        Assert.True(Find("lblConfigureCashlessProductImport").Enabled = (Format = TFOrderIO.OrderFormatEnum.CASHLESS OrElse Format = TFOrderIO.OrderFormatEnum.CashlessDrIS_DEF), "export format " & Format)
+                        Assert.True(Find("lblConfigureCashlessProductImport").Enabled = (Export.Items(Index).DisplayText = "Cashless"), "export format " & Export.Items(Index).DisplayText)
                     Next
                 End Sub))
         Finally
@@ -81,30 +80,135 @@ Public Class UserOptionsHandlerTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Clicks an options button that closes the options on a screen of the main window, its
+    ''' question answered Yes, and returns the screen on top.
+    ''' </summary>
+    Private Shared Function OpenFromOptions(ByVal Window As ScreenEntries, ByVal Button As String) As Control
+        Dim Clicked As Boolean = False, Waited As Integer = 0
+        Window.OnDialog = Function(f As Form)
+                              If TypeOf f Is frmUserOptions Then
+                                  If Not Clicked Then Clicked = True : f.BeginInvoke(New Action(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.Controls.Find(Button, True).Single(), {EventArgs.Empty})))
+                                  ' Options still open after 3 s are closed.
+                                  Waited += 1
+                                  Return Waited < 20
+                              End If
+                              Dim Yes As Button = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
+                              If Yes IsNot Nothing Then Yes.PerformClick()
+                              Return Yes IsNot Nothing
+                          End Function
+        Window.Watch(Sub() OptionsScreensTests.ClickTool(Window.MainForm, "Options"))
+        Return Window.TopScreen()
+    End Function
+
     <Fact>
     Public Sub VoidReceiptOpensFixMistakesOnMoneyReceipts()
         Dim Window As New ScreenEntries
         Try
-            ' The options' Void Receipt button, its question answered Yes: the options close on the
-            ' Fix Mistakes screen listing money receipts.
-            Dim Clicked As Boolean = False, Waited As Integer = 0
-            Window.OnDialog = Function(f As Form)
-                                  If TypeOf f Is frmUserOptions Then
-                                      If Not Clicked Then Clicked = True : f.BeginInvoke(New Action(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.Controls.Find("cmdVoidReceipt", True).Single(), {EventArgs.Empty})))
-                                      ' Options still open after 3 s are closed.
-                                      Waited += 1
-                                      Return Waited < 20
-                                  End If
-                                  Dim Yes As Button = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
-                                  If Yes IsNot Nothing Then Yes.PerformClick()
-                                  Return Yes IsNot Nothing
-                              End Function
-            Window.Watch(Sub() OptionsScreensTests.ClickTool(Window.MainForm, "Options"))
-            Dim Fix As ucVoidTransaction = DirectCast(Window.TopScreen(), ucVoidTransaction)
+            Dim Fix As ucVoidTransaction = DirectCast(OpenFromOptions(Window, "cmdVoidReceipt"), ucVoidTransaction)
             Assert.True(Fix.DisplayMoneyReceipts AndAlso Not Fix.DisplayChecks)
         Finally
             Window.Close()
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub TaxRefundOpensTheOrderCreditOfTheResidentPicked()
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("TAX" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 0)
+        Dim Window As New ScreenEntries
+        Try
+            ' The resident list of Credit Orders; the resident picked opens the order credit on them.
+            Dim Residents As ucResidentOrders = Assert.IsType(Of ucResidentOrders)(OpenFromOptions(Window, "cmdTaxRefund"))
+            Assert.True(Residents.IsCredit)
+            Window.Watch(Sub() Residents.GetType.GetMethod("UcAccountFind1_ResidentSelected", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Residents, {Resident, True}))
+            Assert.Equal(Resident.EntityID, Assert.IsType(Of ucOrderCredit)(Window.TopScreen()).Resident.EntityID)
+        Finally
+            Window.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ResetAllInmatePinsGivesEachResidentANewPin()
+        ' On a site of its own: the reset stops at a resident whose ID is not a number, as the
+        ' program numbers them and the other tests' residents are not.
+        ResidentScreenTests.OnANewSite("PIN SITE",
+            Sub()
+                Dim Residents As FinancialEntity() = {OpenSite.OpenEntity("5001", FinancialEntity.EntityGroupEnum.Resident, 0), OpenSite.OpenEntity("5002", FinancialEntity.EntityGroupEnum.Resident, 0)}
+                Dim Window As New ScreenEntries
+                Dim Seen As New List(Of String)
+                Dim Stage As Integer = 0, Ticks As Integer = 0
+                Dim Click As Action(Of Form, String) = Sub(f, Name) f.BeginInvoke(New Action(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.Controls.Find(Name, True).Single(), {EventArgs.Empty})))
+                ' Options › Reset All Inmate PINs, in the standard mode it opens in, with random PINs;
+                ' the message that ends the reset is kept, then both dialogs close (after 6 s without it too).
+                Window.OnDialog = Function(f As Form)
+                                      Ticks += 1
+                                      If TypeOf f Is frmUserOptions Then
+                                          If Stage = 0 Then Stage = 1 : Click(f, "lnkResetAllInmatePins")
+                                      ElseIf TypeOf f Is frmResetPINs Then
+                                          If Stage = 1 Then Stage = 2 : DirectCast(f.Controls.Find("chkForceRandom", True).Single(), CheckBox).Checked = True : Click(f, "cmdReset")
+                                      Else
+                                          Stage = 3
+                                          Return ReportScreenTests.Record(Seen)(f)
+                                      End If
+                                      Return Stage < 3 AndAlso Ticks < 80
+                                  End Function
+                Try
+                    Window.Watch(Sub() OptionsScreensTests.ClickTool(Window.MainForm, "Options"))
+                Finally
+                    GetType(Form1).Assembly.GetType("appLockdown.modWait").GetMethod("CloseWait").Invoke(Nothing, Nothing)
+                    Window.Close()
+                End Try
+                ' The message shows once the wait window is closed.
+                Assert.Equal({"MessageBoxForm [All passcodes for active residents have been reset.]"}, Seen)
+                For Each Resident As FinancialEntity In Residents
+                    Dim Saved As New FinancialEntityList
+                    Saved.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Resident.EntityID)
+                    Assert.True(Saved(0).PhonePassword >= Globals.GlobalSettings.UserOptions.MinimumPasscode AndAlso Saved(0).PhonePassword > 0, Resident.ResidentIDString & ": " & Saved(0).PhonePassword)
+                Next
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PositivePayTemplateIsBrowsedForAndValidated()
+        Dim Template As String = Path.Combine(Globals.GlobalSettings.StationConfig.SharedFolder, "PosPayTemplate.xml")
+        File.WriteAllText(Template, "<GenericPositivePay CheckOrder=""ASC""><Data><DataNode HardCode=""CHK""/></Data></GenericPositivePay>")
+        Globals.GlobalSettings.UserOptions.UseSecureFileDialog = True
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Dim Stage As Integer = 0, Ticks As Integer = 0, Caption As String = ""
+        Dim Click As Action(Of Form, String) = Sub(f, Name) f.BeginInvoke(New Action(AddressOf DirectCast(f.Controls.Find(Name, True).Single(), Button).PerformClick))
+        ' The Template format shows the template's row; its browse button picks the file in the
+        ' program's file dialog, its Validate button checks the file and says so.
+        Window.OnDialog = Function(f As Form)
+                              Ticks += 1
+                              If TypeOf f Is frmUserOptions AndAlso Stage = 0 Then
+                                  Stage = 1
+                                  Dim Format As Infragistics.Win.UltraWinEditors.UltraComboEditor = DirectCast(f.Controls.Find("cmbPositivePay", True).Single(), Infragistics.Win.UltraWinEditors.UltraComboEditor)
+                                  Format.SelectedItem = Format.Items.Cast(Of Infragistics.Win.ValueListItem).First(Function(i) CInt(i.DataValue) = TFFileIOBase.PositivePayFormats.Template)
+                                  Dim Tabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = DirectCast(f.Controls.Find("UltraTabControl1", True).Single(), Infragistics.Win.UltraWinTabControl.UltraTabControl)
+                                  Tabs.SelectedTab = Tabs.Tabs("Checks")
+                                  Click(f, "cmdPosPayTempPath")
+                              ElseIf TypeOf f Is frmSecureFileExplorer Then
+                                  f.Controls.OfType(Of TextBox).Single().Text = "PosPayTemplate.xml"
+                                  f.AcceptButton.PerformClick()
+                              ElseIf TypeOf f Is frmUserOptions AndAlso Stage = 1 AndAlso f.Controls.Find("txtPositivePayTemplate", True).Single().Text = Template Then
+                                  Stage = 2
+                                  Caption = f.Controls.Find("btnValidatePosPay", True).Single().Text
+                                  Click(f, "btnValidatePosPay")
+                              ElseIf Not TypeOf f Is frmUserOptions Then
+                                  Stage = 3
+                                  Return ReportScreenTests.Record(Seen)(f)
+                              End If
+                              Return Stage < 3 AndAlso Ticks < 40
+                          End Function
+        Try
+            Window.Watch(Sub() OptionsScreensTests.ClickTool(Window.MainForm, "Options"))
+        Finally
+            Globals.GlobalSettings.UserOptions.UseSecureFileDialog = False
+            Window.Close()
+        End Try
+        Assert.Equal("Validate Pos Pay", Caption)
+        Assert.Equal({"MessageBoxForm [The positive pay template is valid.]"}, Seen)
     End Sub
 
 End Class
