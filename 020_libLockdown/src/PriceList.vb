@@ -30,7 +30,7 @@ Public Class PriceList
         MyBase._Baserow = _row
         _row.Name = ""
         _row.DateLastUpdated = Now
-        _row.LastUpdateUserID = 0
+        _row.LastUpdateUserID = GlobalSettings.CurrentUser.UserID
         _row.MarkupMethod = 0
         _row.IsActive = False
         ds.PriceLists.AddPriceListsRow(_row)

@@ -144,13 +144,18 @@ Public Class ResidentScreenTests
     End Sub
 
     <Fact>
-    Public Sub AdminLogsInToANewSiteAndOpensTheResidentScreenWithNoAccessToken()
+    Public Sub AdminLogsInToANewSiteAndOpensTheResidentScreenWithNoAccessTokenAndTheCustomerPrices()
         OnANewSite("NEW SITE", Sub()
                                    Assert.Equal("", Globals.GlobalSettings.UserOptions.LockdownTransferAccessToken)
                                    Dim Window As New ScreenEntries
                                    Try
                                        Dim Shown As String = Window.Click("E", "EditInmate")
                                        Assert.True(Shown = "ucInmate", Shown & " " & Window.WhyNot("ucInmate"))
+                                       ' Customer Prices lists the site's Default Pricing with the user who saved it.
+                                       Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Customer Prices"))
+                                       Dim Lists As Infragistics.Win.UltraWinGrid.UltraGrid = MainWindowTests.Find(Of Infragistics.Win.UltraWinGrid.UltraGrid)(Window.TopScreen(), "gridPricelists")
+                                       Assert.Equal("Default Pricing", CStr(Lists.Rows(0).Cells("Name").Value))
+                                       Assert.Equal("ADMIN ACCOUNT", CStr(Lists.Rows(0).Cells("User").Value))
                                    Finally
                                        Window.Close()
                                    End Try
