@@ -128,7 +128,8 @@ Partial Public Class dsFinancialInterfaces
 
         Public Property Attempts() As Integer
             Get
-                Return CType(Me.GetValue("Attempts"), Integer)
+                ' NULL (new rows, and rows from before the version 906 upgrade) reads as no attempts.
+                Return If(Me.IsNull("Attempts"), 0, CType(Me("Attempts"), Integer))
             End Get
             Set(ByVal value As Integer)
                 Me("Attempts") = value

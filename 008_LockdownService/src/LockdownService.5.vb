@@ -198,12 +198,11 @@ Partial Public Class LockdownService
 
                 Dim objGroupBatch As New FinancialInterfaceList
                 objGroupBatch.DBFindTop(True, FinancialInterfaceList.DBFindEnum.IncompleteByFacilityID, Globals.GlobalSettings.CurrentFacility.FacilityID, DateTimeNow, Globals.GlobalSettings.UserOptions.FinancialInterfacesBatchSize)
-                ' Items created in the last two minutes are kept and the batch is added to them.
+                ' Items created in the last two minutes are kept and the batch is added to them
+                ' (merged by key: the batch holds the newest rows, these among them).
                 ' Otherwise the batch replaces the empty list.
                 If objGroup.Count > 0 Then '#9827, if the previous batch was greater than zero then we are not ready to move onto the next batch
-                    For Each item As FinancialInterface In objGroupBatch
-                        objGroup.Add(item)
-                    Next
+                    objGroup.BaseDataset.Merge(objGroupBatch.BaseDataset)
                 Else 'It's OK to move onto the next batch
                     objGroup = objGroupBatch
                 End If

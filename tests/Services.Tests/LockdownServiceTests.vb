@@ -105,4 +105,43 @@ Public Class LockdownServiceTests
         Assert.Equal(Clerk.UserID, Counted.Item(0).UserID)
     End Sub
 
+    ''' <summary>
+    ''' Phone time billed to the phone time fund with the CTI phone interface and the first commit's
+    ''' local vendor mocks on: the service's minute work sends the queued purchase to the CTI mock,
+    ''' which keeps the balance in its file (C:\Lockdown\DebitTime\CTI, under Mono a folder C: of
+    ''' the working directory), marks it done, and the mock's inquiry answers the amount bought.
+    ''' </summary>
+    <Fact>
+    Public Sub PhoneTimeBilledToThePhoneFundReachesTheCTIPhoneMock()
+        _Fixture.LogIn()
+        Dim Fund As FinancialEntity = OpenSite.OpenEntity("PHONE", FinancialEntity.EntityGroupEnum.SiteFund, 0)
+        With Globals.GlobalSettings.UserOptions
+            .PhoneCardFund = CInt(Fund.EntityID)
+            .PhoneAllowPhoneTimePurchases = True
+            .CTIDebitInterfaceEnabled = True
+            .EnableLocalDebitTimeMockups = True
+        End With
+        Directory.CreateDirectory("C:/Lockdown/DebitTime/CTI")
+        Try
+            Dim Resident As FinancialEntity = OpenSite.OpenEntity("CTI" & New Random().Next(100000, 999999), FinancialEntity.EntityGroupEnum.Resident, 2000)
+            Dim BillID As Long = Resident.BillInternal(Nothing, Fund, 650, "Phone time", Transaction.BillTypeEnum.SalesFees, CInt(OpenSite.Bank.BankAccountID), 0, Date.Now, Date.Now)
+
+            Dim Queue As New FinancialInterfaceList
+            Dim Purchase As Func(Of FinancialInterface) = Function() Queue.Cast(Of FinancialInterface).Single(Function(q) q.Type = FinancialInterface.FinancialInterfaceTypes.CTIDebitTime)
+            Dim Until As Date = Date.Now.AddSeconds(150)
+            Do
+                Threading.Thread.Sleep(2000)
+                Queue.DBFind(True, FinancialInterfaceList.DBFindEnum.ByTransactionID, BillID)
+            Loop Until Purchase().IsComplete OrElse Date.Now > Until
+            Assert.True(Purchase().IsComplete)
+            Dim Attempts As New FinancialInterfaceDetailList
+            Attempts.DBFind(True, FinancialInterfaceDetailList.DBFindEnum.ByFinancialInterfaceID, Purchase().FinancialInterfacesID)
+            Assert.True(Attempts.Cast(Of FinancialInterfaceDetail).Single.Success)
+            Assert.Equal(650, New CTIPhoneInterface().DebitInquiry(Resident))
+        Finally
+            Globals.GlobalSettings.UserOptions.CTIDebitInterfaceEnabled = False
+            Directory.Delete("C:", True)
+        End Try
+    End Sub
+
 End Class
