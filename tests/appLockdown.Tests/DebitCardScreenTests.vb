@@ -58,6 +58,39 @@ Public Class DebitCardScreenTests
         Return r
     End Function
 
+    ''' <summary>A new property group, the site's work-release card group.</summary>
+    Private Shared Function CardGroup() As PropertyGroup
+        Dim Group As PropertyGroup = New PropertyGroupList().NewPropertyGroup
+        Group.GroupName = "WR CARDS " & Unique()
+        Group.IsActive = True
+        Group.DBNew()
+        Globals.GlobalSettings.UserOptions.WorkReleaseDebitCardPropertyGroupID = Group.PropertyGroupID
+        Return Group
+    End Function
+
+    ''' <summary>Move Money on the resident screen: Toggle switches the direction (a Rapid site's dialog opens moving from the card), then the amount and OK; gives the card balance the dialog showed.</summary>
+    Private Shared Function Transfer(ByVal Window As ScreenEntries, ByVal Screen As ucInmate, ByVal Messages As List(Of String), ByVal Toggle As Boolean, ByVal Cents As Long) As String
+        Dim Shown As String = Nothing
+        Dim Clicked As Boolean = False
+        Window.OnDialog = Function(f As Form)
+                              If Not TypeOf f Is frmBalanceTransfer Then Return Noted(f, Messages)
+                              ' Still open after OK: the transfer failed (its message is noted); it is closed.
+                              If Clicked Then Return False
+                              If Shown Is Nothing Then
+                                  Shown = MainWindowTests.Find(Of Control)(f, "lblCardBalance").Text
+                                  If Toggle Then Invoke(f, "cmdTransferType_Click", f, EventArgs.Empty)
+                                  MainWindowTests.Find(Of ucIntegerEdit)(f, "nmAmount").Value = Cents
+                                  f.BeginInvoke(New Action(Sub()
+                                                               MainWindowTests.Find(Of Button)(f, "cmdOK").PerformClick()
+                                                               Clicked = True
+                                                           End Sub))
+                              End If
+                              Return True
+                          End Function
+        Window.Watch(Sub() ScreenEntries.ClickItem(Screen, MainWindowTests.Find(Of UltraExplorerBar)(Screen, "UltraExplorerBar1"), "MoveMoney"))
+        Return Shown
+    End Function
+
     ''' <summary>The holder and balance (cents) the service gives for a swiped card.</summary>
     Private Shared Function CardBalance(ByVal Number As String, Optional ByRef Holder As String = "") As Long
         Dim Balance As String = "-1"
@@ -88,11 +121,7 @@ Public Class DebitCardScreenTests
     Public Sub WorkReleaseLoadPutsTheAmountOnEachResidentsCard()
         Dim Cards As String() = {"4000000000000011", "4000000000000029"}
         Service(Cards)
-        Dim Group As PropertyGroup = New PropertyGroupList().NewPropertyGroup
-        Group.GroupName = "WR CARDS " & Unique()
-        Group.IsActive = True
-        Group.DBNew()
-        Globals.GlobalSettings.UserOptions.WorkReleaseDebitCardPropertyGroupID = Group.PropertyGroupID
+        Dim Group As PropertyGroup = CardGroup()
         Dim Residents As FinancialEntity() = {Resident(5000), Resident(4000)}
         For i As Integer = 0 To 1
             Dim Card As ResidentProperty = New ResidentPropertyList().NewResidentProperty
@@ -195,32 +224,72 @@ Public Class DebitCardScreenTests
         Try
             Dim Screen As ucInmate = ResidentBillingScreenTests.OpenResidentScreen(Window)
             Invoke(Screen, "UcInmateFindDropdown1_InmateSelected", r, True)
-            Dim Transfer As Action(Of Boolean, Long) =
-                Sub(ToCard, Cents)
-                    Dim Done As Boolean = False
-                    Window.OnDialog = Function(f As Form)
-                                          If Not TypeOf f Is frmBalanceTransfer Then Return Noted(f, Messages)
-                                          If Not Done Then
-                                              Done = True
-                                              If ToCard Then Invoke(f, "cmdTransferType_Click", f, EventArgs.Empty)
-                                              MainWindowTests.Find(Of ucIntegerEdit)(f, "nmAmount").Value = Cents
-                                              f.BeginInvoke(New Action(AddressOf MainWindowTests.Find(Of Button)(f, "cmdOK").PerformClick))
-                                          End If
-                                          Return True
-                                      End Function
-                    Window.Watch(Sub() ScreenEntries.ClickItem(Screen, MainWindowTests.Find(Of UltraExplorerBar)(Screen, "UltraExplorerBar1"), "MoveMoney"))
-                End Sub
-
-            Transfer(True, 2500)
+            Transfer(Window, Screen, Messages, True, 2500)
             Assert.Equal(2500, r.GetVirtualCardBalance())
             Assert.Equal(3500, Balance(r))
-            Transfer(False, 1000)
+            Transfer(Window, Screen, Messages, False, 1000)
             Assert.Equal(1500, r.GetVirtualCardBalance())
             Assert.Equal(4500, Balance(r))
             Assert.Empty(Messages.Where(Function(m) m.Contains("problem")))
         Finally
             Close(Window)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' The Caldenex Balance Transfer (to the card only) against the tokenized card service stand-in,
+    ''' on https with the certificate its script makes and has Mono trust: the program's binding and
+    ''' checks stay as they are.
+    ''' </summary>
+    <Fact>
+    Public Sub CaldenexBalanceTransferLoadsTheWorkReleaseCard()
+        Dim Folder As String = AppDomain.CurrentDomain.BaseDirectory
+        Using Trust As Process = Process.Start(New ProcessStartInfo("bash", """" & Path.Combine(Folder, "trust-certificate.sh") & """ """ & Folder & """") With {.UseShellExecute = False})
+            Trust.WaitForExit()
+            Assert.Equal(0, Trust.ExitCode)
+        End Using
+        Using Tokenized As New DebitCardService.TokenizedDebitCardServer(0, Path.Combine(Folder, "tokenized.pfx"))
+            Dim Library As Integer = Globals.GlobalSettings.UserOptions.DebitCardLibrary
+            ' The loads send MoneyFormat's text less its "$": the program runs with an English (US)
+            ' culture, which the dialogs' message loop takes from the default.
+            Dim Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+            Dim DefaultCulture As Globalization.CultureInfo = Globalization.CultureInfo.DefaultThreadCurrentCulture
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+            Globalization.CultureInfo.DefaultThreadCurrentCulture = Threading.Thread.CurrentThread.CurrentCulture
+            Dim Window As New ScreenEntries
+            Dim Messages As New List(Of String)
+            Try
+                Dim Proxy As String = "CX" & Unique()
+                Tokenized.Issue(Proxy)
+                Globals.GlobalSettings.UserOptions.DebitCardLibrary = ModGeneral.DebitLibrary.Caldenex
+                Globals.GlobalSettings.UserOptions.TokenizedDebitServiceEndpoint = Tokenized.Url
+                Globals.GlobalSettings.UserOptions.WRDebitCardBillingFund = CInt(OpenSite.OpenEntity("WR CARD " & Unique(), FinancialEntity.EntityGroupEnum.SiteFund, 0).EntityID)
+                Globals.GlobalSettings.LoadSiteFunds()
+                CardGroup()
+                Dim r As FinancialEntity = Resident(6000)
+                r.SocialSecurityID = "123456789"
+                r.Birthday = #3/4/1985#
+                r.DBUpdate()
+                ' Enrolment registers the card with the vendor and gives it to the resident.
+                DebitCardsTokenized.RegisterPerDiemCard(Proxy, r, Nothing)
+                Dim Screen As ucInmate = ResidentBillingScreenTests.OpenResidentScreen(Window)
+                Invoke(Screen, "UcInmateFindDropdown1_InmateSelected", r, True)
+
+                Assert.Equal(modMisc.MoneyFormat(0), Transfer(Window, Screen, Messages, False, 2500))
+                Assert.Empty(Messages)
+                Assert.Equal(2500L, DebitCardsTokenized.GetCardBalanceLong(Proxy))
+                Assert.Equal(3500L, Balance(r))
+                Assert.Equal(modMisc.MoneyFormat(2500), Transfer(Window, Screen, Messages, False, 1000))
+                Assert.Equal(3500L, DebitCardsTokenized.GetCardBalanceLong(Proxy))
+                Assert.Equal(2500L, Balance(r))
+                Assert.Empty(Messages)
+            Finally
+                Globals.GlobalSettings.UserOptions.DebitCardLibrary = Library
+                Threading.Thread.CurrentThread.CurrentCulture = Culture
+                Globalization.CultureInfo.DefaultThreadCurrentCulture = DefaultCulture
+                Close(Window)
+            End Try
+        End Using
     End Sub
 
 End Class
