@@ -16,11 +16,13 @@ Module modWait
     ''' Read once when the module initializes; later changes to the user option are not seen here.
     ''' </summary>
     Private _PostingRestrictionOverride As Boolean = libLockdown.Globals.GlobalSettings.UserOptions.PostingRestrictionOverride
+    Private ReadOnly _OnCallingThread As Boolean = Type.GetType("Mono.Runtime") IsNot Nothing
 
     Public Sub ProgressBarWait(ByVal TestForm As frmTest, ByVal Message As String)
 
         _WaitMessage = Message
         _TestForm = TestForm
+        If ShownOnCallingThread() Then Exit Sub
         ' The dialog runs on its own thread with its own message loop, so it keeps painting while
         ' the calling thread works.
         Dim t As New Threading.Thread(AddressOf StartWait)
@@ -34,6 +36,7 @@ Module modWait
 
         _WaitMessage = Message
         _GoldenEagleImport = Import
+        If ShownOnCallingThread() Then Exit Sub
         Dim t As New Threading.Thread(AddressOf StartWait)
         t.Start()
         Threading.Thread.Sleep(200)
@@ -44,6 +47,7 @@ Module modWait
 
         _WaitMessage = Message
         _LANDAVELImport = Import
+        If ShownOnCallingThread() Then Exit Sub
         Dim t As New Threading.Thread(AddressOf StartWait)
         t.Start()
         Threading.Thread.Sleep(200)
@@ -54,6 +58,7 @@ Module modWait
 
         _WaitMessage = Message
         _WaitImport = Import
+        If ShownOnCallingThread() Then Exit Sub
         Dim t As New Threading.Thread(AddressOf StartWait)
         t.Start()
         Threading.Thread.Sleep(200)
@@ -64,6 +69,7 @@ Module modWait
 
         _WaitMessage = Message
         _WaitInvoice = Invoice
+        If ShownOnCallingThread() Then Exit Sub
         Dim t As New Threading.Thread(AddressOf StartWait)
         t.Start()
         Threading.Thread.Sleep(200)
@@ -74,6 +80,7 @@ Module modWait
 
         _WaitEntity = Entity
         _WaitMessage = Message
+        If ShownOnCallingThread() Then Exit Sub
         Dim t As New Threading.Thread(AddressOf StartWait)
         t.Start()
         Threading.Thread.Sleep(200)
@@ -84,6 +91,7 @@ Module modWait
 
         _WaitIndefinite = True
         _WaitMessage = Message
+        If ShownOnCallingThread() Then Exit Sub
         Dim t As New Threading.Thread(AddressOf StartWait)
         t.Start()
         Threading.Thread.Sleep(200)
@@ -93,6 +101,7 @@ Module modWait
     Public Sub ShowWaitBox(ByVal Message As String)
 
         _WaitMessage = Message
+        If ShownOnCallingThread() Then Exit Sub
         Dim t As New Threading.Thread(AddressOf StartWait)
         ' Unlike the ProgressBarWait overloads, this one does not pause after starting the thread.
         t.Start()
@@ -158,9 +167,26 @@ Module modWait
 
         Wait.Progress.Visible = DoProgress
 
-        Windows.Forms.Application.Run(Wait)
+        If _OnCallingThread Then
+            Wait.Show()
+            Wait.Refresh()
+        Else
+            Windows.Forms.Application.Run(Wait)
+        End If
 
     End Sub
+
+    ''' <summary>
+    ''' Under Mono, System.Drawing (libgdiplus with pango) is not thread-safe: a second thread drawing
+    ''' text while the calling thread draws corrupts their font caches and the process aborts. There
+    ''' the dialog is shown on the calling thread instead of its own (it paints when that thread lets
+    ''' it), and this returns True.
+    ''' </summary>
+    Private Function ShownOnCallingThread() As Boolean
+        If Not _OnCallingThread Then Return False
+        StartWait()
+        Return True
+    End Function
 
     Public Sub CloseWait()
 
