@@ -211,6 +211,8 @@ Namespace Global.Infragistics.Win.UltraWinExplorerBar
 
         Private _initializing As Boolean
         Private _dirty As Boolean
+        ''' <summary>The headers' bold font and the bar font it was made from: one for every layout, not a new one per header each time.</summary>
+        Private _headerFont As Font, _headerFontBase As Font
         Private ReadOnly _appearance As AppearanceSlot
 
         Public Event ItemClick As EventHandler(Of ItemEventArgs)
@@ -282,10 +284,14 @@ Namespace Global.Infragistics.Win.UltraWinExplorerBar
             Dim x As Integer = Math.Max(4, Margins.Left)
             Dim w As Integer = Math.Max(40, ClientSize.Width - x - Math.Max(4, Margins.Right) - SystemInformation.VerticalScrollBarWidth)
             Dim headLook As Appearance = GroupSettings.AppearancesSmall.HeaderAppearance
+            If _headerFontBase IsNot Font Then
+                _headerFontBase = Font
+                _headerFont = New Font(Font, FontStyle.Bold)
+            End If
             For Each g As UltraExplorerBarGroup In Groups
                 If Not g.Visible Then Continue For
                 Dim header As New Label With {.Text = g.Text, .Location = New Point(x, y), .Size = New Size(w, 22), .TextAlign = System.Drawing.ContentAlignment.MiddleLeft,
-                    .Font = New Font(Font, FontStyle.Bold), .BackColor = SystemColors.ActiveCaption, .ForeColor = SystemColors.ActiveCaptionText, .Cursor = Cursors.Hand,
+                    .Font = _headerFont, .BackColor = SystemColors.ActiveCaption, .ForeColor = SystemColors.ActiveCaptionText, .Cursor = Cursors.Hand,
                     .Anchor = AnchorStyles.Left Or AnchorStyles.Top Or AnchorStyles.Right, .Tag = g}
                 headLook.ApplyTo(header)
                 g.Settings.AppearancesSmall.HeaderAppearance.ApplyTo(header)

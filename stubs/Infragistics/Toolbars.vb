@@ -241,22 +241,26 @@ Namespace Global.Infragistics.Win.UltraWinToolbars
             Next
         End Sub
 
-        ''' <summary>The menu items of one toolbar, each carrying its tool.</summary>
-        Friend Function MenuItems(bar As UltraToolbar) As List(Of ToolStripItem)
-            Return Items(bar.NonInheritedTools)
+        ''' <summary>
+        ''' The menu items of one toolbar, each carrying its tool, in the strip's font. An item without a
+        ''' font of its own that stands on no shown strip (those of a closed drop-down) makes, under
+        ''' Mono, a new font each time its Font is read, left for the finalizer to delete.
+        ''' </summary>
+        Friend Function MenuItems(bar As UltraToolbar, font As Font) As List(Of ToolStripItem)
+            Return Items(bar.NonInheritedTools, font)
         End Function
-        Private Function Items(tools As ToolsCollection) As List(Of ToolStripItem)
+        Private Function Items(tools As ToolsCollection, font As Font) As List(Of ToolStripItem)
             Dim result As New List(Of ToolStripItem)
             For Each t As ToolBase In tools
                 Dim root As ToolBase = t.Root
                 Dim sp As SharedProps = root.SharedPropsInternal
                 If Not sp.Visible Then Continue For
-                If t.InstanceProps.IsFirstInGroup AndAlso result.Count > 0 Then result.Add(New ToolStripSeparator())
-                Dim item As New ToolStripMenuItem(If(sp.Caption, t.Key)) With {.Tag = t}
+                If t.InstanceProps.IsFirstInGroup AndAlso result.Count > 0 Then result.Add(New ToolStripSeparator() With {.Font = font})
+                Dim item As New ToolStripMenuItem() With {.Font = font, .Text = If(sp.Caption, t.Key), .Tag = t}
                 Dim img As Image = sp.AppearancesSmall.Appearance.GetImage(Nothing)
                 If img IsNot Nothing Then item.Image = img
                 If TypeOf root Is PopupMenuTool Then
-                    item.DropDownItems.AddRange(Items(DirectCast(root, PopupMenuTool).Tools).ToArray())
+                    item.DropDownItems.AddRange(Items(DirectCast(root, PopupMenuTool).Tools, font).ToArray())
                 Else
                     AddHandler item.Click, Sub(s, e) RaiseEvent ToolClick(Me, New ToolClickEventArgs(DirectCast(DirectCast(s, ToolStripItem).Tag, ToolBase)))
                 End If
@@ -328,7 +332,7 @@ Namespace Global.Infragistics.Win.UltraWinToolbars
             Dim strip As New MenuStrip With {.Dock = DockStyle.Fill, .GripStyle = ToolStripGripStyle.Hidden}
             For Each bar As UltraToolbar In _manager.Toolbars
                 If _position = DockedPosition.Top Then
-                    strip.Items.AddRange(_manager.MenuItems(bar).ToArray())
+                    strip.Items.AddRange(_manager.MenuItems(bar, strip.Font).ToArray())
                     any = True
                 End If
             Next

@@ -8,13 +8,15 @@ Namespace Global.Infragistics.Win
         Public Event Changed As EventHandler
         Private _bold As DefaultableBoolean, _italic As DefaultableBoolean
         Private _size As Single, _name As String
+        ''' <summary>The last font made, and the font it was made from.</summary>
+        Private _made As Font, _madeFrom As Font
 
         Public Property Bold As DefaultableBoolean
             Get
                 Return _bold
             End Get
             Set(value As DefaultableBoolean)
-                _bold = value : RaiseEvent Changed(Me, EventArgs.Empty)
+                _bold = value : _made = Nothing : RaiseEvent Changed(Me, EventArgs.Empty)
             End Set
         End Property
         Public Property Italic As DefaultableBoolean
@@ -22,7 +24,7 @@ Namespace Global.Infragistics.Win
                 Return _italic
             End Get
             Set(value As DefaultableBoolean)
-                _italic = value : RaiseEvent Changed(Me, EventArgs.Empty)
+                _italic = value : _made = Nothing : RaiseEvent Changed(Me, EventArgs.Empty)
             End Set
         End Property
         Public Property SizeInPoints As Single
@@ -30,7 +32,7 @@ Namespace Global.Infragistics.Win
                 Return _size
             End Get
             Set(value As Single)
-                _size = value : RaiseEvent Changed(Me, EventArgs.Empty)
+                _size = value : _made = Nothing : RaiseEvent Changed(Me, EventArgs.Empty)
             End Set
         End Property
         Public Property Name As String
@@ -38,7 +40,7 @@ Namespace Global.Infragistics.Win
                 Return _name
             End Get
             Set(value As String)
-                _name = value : RaiseEvent Changed(Me, EventArgs.Empty)
+                _name = value : _made = Nothing : RaiseEvent Changed(Me, EventArgs.Empty)
             End Set
         End Property
 
@@ -59,14 +61,21 @@ Namespace Global.Infragistics.Win
             End Set
         End Property
 
-        ''' <summary>The font these settings make from a base font.</summary>
+        ''' <summary>
+        ''' The font these settings make from a base font. Asked again with the same base, or with the
+        ''' font made (the control's font once applied), it gives the same font, made once: each new
+        ''' one is left for the finalizer to delete.
+        ''' </summary>
         Public Function Apply(baseFont As Font) As Font
             If baseFont Is Nothing Then baseFont = Control.DefaultFont
             If _bold = DefaultableBoolean.Default AndAlso _italic = DefaultableBoolean.Default AndAlso _size <= 0 AndAlso String.IsNullOrEmpty(_name) Then Return baseFont
+            If _made IsNot Nothing AndAlso (baseFont Is _madeFrom OrElse baseFont Is _made) Then Return _made
             Dim style As FontStyle = baseFont.Style
             style = Flag(style, FontStyle.Bold, _bold)
             style = Flag(style, FontStyle.Italic, _italic)
-            Return New Font(If(String.IsNullOrEmpty(_name), baseFont.FontFamily.Name, _name), If(_size > 0, _size, baseFont.SizeInPoints), style, GraphicsUnit.Point)
+            _madeFrom = baseFont
+            _made = New Font(If(String.IsNullOrEmpty(_name), baseFont.FontFamily.Name, _name), If(_size > 0, _size, baseFont.SizeInPoints), style, GraphicsUnit.Point)
+            Return _made
         End Function
 
         Private Shared Function Flag(style As FontStyle, f As FontStyle, v As DefaultableBoolean) As FontStyle
