@@ -11,10 +11,11 @@ export MONO_DEBUG="${MONO_DEBUG:+$MONO_DEBUG,}no-gdb-backtrace"
 dotnet build Lockdown.sln -nologo -v:q -clp:NoSummary -m:4 || { echo "0 passed, 1 failed"; exit 1; }
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe 2>/dev/null | head -1)
 passed=0; failed=0; rc=0
-# One run of a test project, its output kept in $2. The longest run takes under 2 minutes: one that
-# hangs gets SIGQUIT after 5 (Mono prints every thread's stack), then is killed.
+# One run of a test project, its output kept in $2. The slowest takes under 2 minutes, under 4 on a
+# busy machine where failing tests wait out their timeouts: a run that hangs gets SIGQUIT after 10
+# (Mono prints every thread's stack), then is killed.
 run_tests() {
-  timeout -s QUIT -k 30 300 mono "$runner" "$1" -parallel none 2>&1 | tee "$2"
+  timeout -s QUIT -k 30 600 mono "$runner" "$1" -parallel none 2>&1 | tee "$2"
 }
 # The run's summary line, empty when it crashed or hung.
 summary() {
