@@ -284,6 +284,10 @@ Public Class DebitCardScreenTests
                 Assert.Equal(2500L, Balance(r))
                 Assert.Empty(Messages)
             Finally
+                ' Mono's WCF opens a TransactionScope when a WSHttpBinding client's factory opens and
+                ' never ends it, so a database connection opened later on this thread would ask to
+                ' join a distributed transaction, which the SQL Server stand-in refuses.
+                Transactions.Transaction.Current = Nothing
                 Globals.GlobalSettings.UserOptions.DebitCardLibrary = Library
                 Threading.Thread.CurrentThread.CurrentCulture = Culture
                 Globalization.CultureInfo.DefaultThreadCurrentCulture = DefaultCulture
