@@ -109,10 +109,13 @@ Public Class LockdownServiceTests
     ''' Phone time billed to the phone time fund with the CTI phone interface and the first commit's
     ''' local vendor mocks on: the service's minute work sends the queued purchase to the CTI mock,
     ''' which keeps the balance in its file (C:\Lockdown\DebitTime\CTI, under Mono a folder C: of
-    ''' the working directory), marks it done, and the mock's inquiry answers the amount bought.
+    ''' the working directory), marks it done, and the mock's inquiry answers the amount bought; the
+    ''' purchase's upload to the trust fund reaches the deposit service stand-in
+    ''' (stubs/DepositService, at the AlvoZaKioskServiceEndpoint option), which keeps it, and is
+    ''' marked done.
     ''' </summary>
     <Fact>
-    Public Sub PhoneTimeBilledToThePhoneFundReachesTheCTIPhoneMock()
+    Public Sub PhoneTimeBilledToThePhoneFundReachesTheCTIPhoneMockAndTheDepositService()
         _Fixture.LogIn()
         Dim Fund As FinancialEntity = OpenSite.OpenEntity("PHONE", FinancialEntity.EntityGroupEnum.SiteFund, 0)
         With Globals.GlobalSettings.UserOptions
@@ -122,23 +125,35 @@ Public Class LockdownServiceTests
             .EnableLocalDebitTimeMockups = True
         End With
         Directory.CreateDirectory("C:/Lockdown/DebitTime/CTI")
+        Dim Deposits As New DepositService.DepositServer(0)
+        Globals.GlobalSettings.UserOptions.AlvoZaKioskServiceEndpoint = Deposits.Url
         Try
             Dim Resident As FinancialEntity = OpenSite.OpenEntity("CTI" & New Random().Next(100000, 999999), FinancialEntity.EntityGroupEnum.Resident, 2000)
             Dim BillID As Long = Resident.BillInternal(Nothing, Fund, 650, "Phone time", Transaction.BillTypeEnum.SalesFees, CInt(OpenSite.Bank.BankAccountID), 0, Date.Now, Date.Now)
 
             Dim Queue As New FinancialInterfaceList
             Dim Purchase As Func(Of FinancialInterface) = Function() Queue.Cast(Of FinancialInterface).Single(Function(q) q.Type = FinancialInterface.FinancialInterfaceTypes.CTIDebitTime)
+            Dim Upload As Func(Of FinancialInterface) = Function() Queue.Cast(Of FinancialInterface).Single(Function(q) q.Type = FinancialInterface.FinancialInterfaceTypes.CTIDebitTimeTFUpload)
             Dim Until As Date = Date.Now.AddSeconds(150)
             Do
                 Threading.Thread.Sleep(2000)
                 Queue.DBFind(True, FinancialInterfaceList.DBFindEnum.ByTransactionID, BillID)
-            Loop Until Purchase().IsComplete OrElse Date.Now > Until
+            Loop Until (Purchase().IsComplete AndAlso Upload().IsComplete) OrElse Date.Now > Until
             Assert.True(Purchase().IsComplete)
             Dim Attempts As New FinancialInterfaceDetailList
             Attempts.DBFind(True, FinancialInterfaceDetailList.DBFindEnum.ByFinancialInterfaceID, Purchase().FinancialInterfacesID)
             Assert.True(Attempts.Cast(Of FinancialInterfaceDetail).Single.Success)
             Assert.Equal(650, New CTIPhoneInterface().DebitInquiry(Resident))
+            Assert.True(Upload().IsComplete)
+            Dim Kept As Xml.Linq.XElement = Deposits.Transactions.Single
+            Dim Field As Func(Of String, String) = Function(Name) Kept.Elements.Single(Function(e) e.Name.LocalName = Name).Value
+            Assert.Equal(Upload().Guid.ToString, Field("TransactionGUID"))
+            Assert.Equal("650", Field("Amount"))
+            Assert.Equal("0", Field("TFFee"))
+            Assert.Equal(Resident.ResidentIDString, Field("PhoneAccount"))
+            Assert.Equal("200", Field("Type"))
         Finally
+            Deposits.Dispose()
             Globals.GlobalSettings.UserOptions.CTIDebitInterfaceEnabled = False
             Directory.Delete("C:", True)
         End Try
