@@ -6,7 +6,8 @@ Imports Infragistics.Win.UltraWinTabControl
 ''' <summary>
 ''' The resident screen's Bond CC Pay against the maker's deposit service stand-in
 ''' (stubs/DepositService, its WCF form over https, reached through the AlvoZaKioskSVCEndpoint
-''' option).
+''' option), and Residents › ADOC Import against the ADOC trust fund stand-in
+''' (stubs/ADOCCommissaryService, reached through the ADOCCommissaryServiceEndpoint option).
 ''' </summary>
 <Collection("Program")>
 Public Class DepositAndADOCServiceTests
@@ -82,6 +83,33 @@ Public Class DepositAndADOCServiceTests
                 Globals.GlobalSettings.UserOptions.CreditCardStoragePropertyGroupID = 0
             End Try
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' ADOC Import brings each active resident's balance in line with the trust fund: two residents
+    ''' the trust fund holds get its balances (one raised, one lowered); the others, whom it does
+    ''' not hold, are left alone.
+    ''' </summary>
+    <Fact>
+    Public Sub ADOCImportSyncsTheResidentsBalancesWithTheTrustFund()
+        Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+        Dim Raised As FinancialEntity = OpenSite.OpenEntity("AIS" & Tag & "A", FinancialEntity.EntityGroupEnum.Resident, 1000)
+        Dim Lowered As FinancialEntity = OpenSite.OpenEntity("AIS" & Tag & "B", FinancialEntity.EntityGroupEnum.Resident, 5000)
+        Dim Other As FinancialEntity = OpenSite.OpenEntity("AIS" & Tag & "C", FinancialEntity.EntityGroupEnum.Resident, 700)
+        Using Server As New ADOCCommissaryService.TrustFundServer(0)
+            Server.Account(Globals.GlobalSettings.Site.Code, Raised.ResidentIDString, 25.5D)
+            Server.Account(Globals.GlobalSettings.Site.Code, Lowered.ResidentIDString, 12.25D)
+            Globals.GlobalSettings.UserOptions.ADOCCommissaryServiceEndpoint = Server.Url
+            Dim Window As New ScreenEntries
+            Try
+                Assert.Contains("Import Complete.", Window.Click("M", "ADOC Import"))
+            Finally
+                Window.Close()
+            End Try
+        End Using
+        Assert.Equal(2550L, Raised.GetPrimaryAccountBalance(OpenSite.Bank.BankAccountID))
+        Assert.Equal(1225L, Lowered.GetPrimaryAccountBalance(OpenSite.Bank.BankAccountID))
+        Assert.Equal(700L, Other.GetPrimaryAccountBalance(OpenSite.Bank.BankAccountID))
     End Sub
 
 End Class
