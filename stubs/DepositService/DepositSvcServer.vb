@@ -4,10 +4,10 @@
 ' encoding (SOAP 1.2, WS-Addressing) over https, so this answers, on 127.0.0.1 over https with the
 ' certificate that stubs/DebitCardService/trust-certificate.sh makes and has this machine's Mono
 ' trust, binary messages read and written by the framework's own binary encoder. It answers the two
-' calls of the OFAC check and keeps in memory the no-trade list and the accounts on hold it is
-' started with, and the temporary accounts it opens: CreateTemporaryAccount screens the depositor's
-' name against the list and opens the account (put on hold when the name is listed), and
-' OfacCheckAccount answers from the account whether it is on hold. The accounts of the site's
+' calls of the OFAC check and keeps in memory the no-trade list and the accounts on hold, given at
+' its start or opened here: CreateTemporaryAccount screens the depositor's name against the list and
+' opens the account (put on hold when the name is listed), and OfacCheckAccount answers from the
+' account whether it is on hold. The accounts of the site's
 ' residents reach the maker through the site's uploads to the transfer server, not here: an account
 ' this stand-in has not opened is taken for one of them, clean unless it was held at the start.
 ' Tokens and credentials are not checked.
