@@ -2,7 +2,7 @@ Public Class NetdataIO
 	Inherits TFFileFromString
 
 	Protected Overrides Function ProcessImportLine(ByVal Line As String, ByVal LineNumber As Integer) As String
-		If Line.Length > NetdataImportFormat.Balance_Start + NetdataImportFormat.Balance_Length Then
+		If Line.Length >= NetdataImportFormat.Balance_Start + NetdataImportFormat.Balance_Length Then
 			Dim Database As clDatabase.Database = GlobalSettings.Database
 			Dim Resident As FinancialEntity
 			Dim Residents As New FinancialEntityList

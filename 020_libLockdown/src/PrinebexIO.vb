@@ -148,7 +148,7 @@ Public Class PrinebexIO
         If r.IsNew Then
             r.OpenEntity(x, CType(_Balance * 100, Long), Transaction.AddTypeEnum.Import, _
             "IMPORTED BALANCE", False, _
-            Now, Now, vbNullString, 0, 0, False)
+            Now, Now, "", 0, 0, False)
         Else
             r.DBUpdate()
             ' IsActive cannot be tested here because BeforeImport cleared it for everyone, so the
@@ -165,8 +165,8 @@ Public Class PrinebexIO
             If i <> 0 Then
                 r.CashReceipt(x, Nothing, i, _
                     r.Comment, Transaction.AddTypeEnum.Import, _
-                  DateNow, DateNow, vbNullString, _
-                  0, 0, False, Nothing, vbNullString, 0, Nothing, 0)
+                  DateNow, DateNow, "", _
+                  0, 0, False, Nothing, "", 0, Nothing, 0)
             End If
         End If
 
@@ -190,7 +190,7 @@ Public Class PrinebexIO
         Dim tl As New TransactionList
         tl.DBFind(True, TransactionList.DBFindEnum.UncountedImportsByDrawer, GlobalSettings.CashDrawer.CashDrawerID)
         If tl.Count > 0 Then
-            GlobalSettings.CashDrawer.CloseDrawer(tl, tl.TotalCashDrawerAmount, "IMPORT " & DateNow(), DateNow, DateNow(), vbNullString)
+            GlobalSettings.CashDrawer.CloseDrawer(tl, tl.TotalCashDrawerAmount, "IMPORT " & DateNow(), DateNow, DateNow(), "")
         End If
     End Function
     Public Function ExportLANDAVELFile(ByRef Invoices As InvoiceList, ByVal streamexport As Stream)
