@@ -386,10 +386,10 @@ Partial Public Class Form1
                         Try
                             Dim debtcollection As New TransactionList
                             Dim strExportFile As String
-                            ' Zeros select all types and entities within the chosen dates. The
-                            ' TRIP and SDC branches then run further DBFind calls on the same
-                            ' list.
-                            debtcollection.DBFind(True, TransactionList.DBFindEnum.TransactionsByTypeEntityDate, 0, 0, frm.StartDate, frm.EndDate)
+                            ' The debt transfers to a collection fund within the chosen dates, of
+                            ' every resident (the writers take transfers). The TRIP and SDC
+                            ' branches then run further DBFind calls on the same list.
+                            debtcollection.DBFind(True, TransactionList.DBFindEnum.TransactionsByTypeEntityDate, Transaction.TransactionType.ResidentDebtTransfer, 0, frm.StartDate, frm.EndDate)
 
                             Dim objFileIO As TFFileFromString
 

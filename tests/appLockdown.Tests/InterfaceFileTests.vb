@@ -1,6 +1,8 @@
+Imports System.Reflection
+
 ''' <summary>
 ''' Imports and exports of the Import/Export menu run with files in the layout their code reads
-''' (issue 44): NetData and Prinebex resident imports.
+''' (issue 44): NetData and Prinebex resident imports, the collection agency debt export.
 ''' </summary>
 <Collection("Program")>
 Public Class InterfaceFileTests
@@ -76,6 +78,35 @@ Public Class InterfaceFileTests
         Assert.Equal("P", Ivan.MiddleName)
         Assert.Equal(2000, Ivan.GetPrimaryAccountBalance)
         Assert.Equal(1250, Resident(Second).GetPrimaryAccountBalance)
+    End Sub
+
+    <Fact>
+    Public Sub CollectionAgencyExportWritesTheDebtsTransferredToTheAgency()
+        Dim Name As String = "CAE" & Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+        Dim Debtor As FinancialEntity = OpenSite.OpenEntity(Name, FinancialEntity.EntityGroupEnum.Resident, 0)
+        Dim Fund As FinancialEntity = OpenSite.OpenEntity("F" & Name, FinancialEntity.EntityGroupEnum.SiteFund, 0)
+        Dim Agency As FinancialEntity = OpenSite.OpenEntity("A" & Name, FinancialEntity.EntityGroupEnum.SiteFund, 0)
+        Dim Bills As New TransactionList
+        Bills.DBFind(True, TransactionList.DBFindEnum.TransactionByID, Debtor.BillInternal(Nothing, Fund, 300, "Damage", Transaction.BillTypeEnum.SalesFees, CInt(OpenSite.Bank.BankAccountID), 0, Date.Now, Date.Now))
+        Bills(0).DebtTransfer(Nothing, Bills(0), Agency, "", Date.Now, Date.Now, "")
+        Dim SavedFolder As String = Globals.GlobalSettings.UserOptions.DebtExportFolder
+        Globals.GlobalSettings.UserOptions.DebtExportFolder = _Folder
+        Dim Seen As List(Of String)
+        Try
+            ' The date range dialog opens on today; OK exports.
+            Dim Clicked As Boolean = False
+            Seen = Run("Collection Agency Batch Export", Function(f)
+                                                            If Not TypeOf f Is frmGetDateRange Then Return False
+                                                            If Not Clicked Then f.BeginInvoke(New Action(Sub() f.GetType.GetMethod("cmdOK_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f, EventArgs.Empty})))
+                                                            Clicked = True
+                                                            Return True
+                                                        End Function)
+        Finally
+            Globals.GlobalSettings.UserOptions.DebtExportFolder = SavedFolder
+        End Try
+        Assert.True(Seen.Any(Function(d) d.Contains("[Exported to ")), String.Join(vbLf, Seen))
+        Dim Line As String = Assert.Single(File.ReadAllLines(Path.Combine(_Folder, "Collections.csv")), Function(l) l.StartsWith(Name & ","))
+        Assert.EndsWith(",3.00," & Fund.Name, Line)
     End Sub
 
 End Class
