@@ -159,6 +159,7 @@ Partial Class ucJobAssignments
         Me.UltraLabel1 = New Infragistics.Win.Misc.UltraLabel()
         Me.cmbJobs = New Infragistics.Win.UltraWinEditors.UltraComboEditor()
         Me.lblResident = New Infragistics.Win.Misc.UltraLabel()
+        Me.UcAccountFind1 = New appLockdown.ucAccountFind()
         Me.CmdClose = New Infragistics.Win.Misc.UltraButton()
         Me.cmdDelete = New Infragistics.Win.Misc.UltraButton()
         Me.cmdSave = New Infragistics.Win.Misc.UltraButton()
@@ -438,6 +439,14 @@ Partial Class ucJobAssignments
         Me.lblResident.TabIndex = 331
         Me.lblResident.Text = "Resident:"
         '
+        'UcAccountFind1
+        '
+        Me.UcAccountFind1.Font = New System.Drawing.Font("Arial", 12.0!)
+        Me.UcAccountFind1.Location = New System.Drawing.Point(128, 72)
+        Me.UcAccountFind1.Name = "UcAccountFind1"
+        Me.UcAccountFind1.Size = New System.Drawing.Size(368, 25)
+        Me.UcAccountFind1.TabIndex = 330
+        '
         'CmdClose
         '
         Me.CmdClose.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
@@ -539,6 +548,7 @@ Partial Class ucJobAssignments
         Me.Controls.Add(Me.cmdDelete)
         Me.Controls.Add(Me.cmdSave)
         Me.Controls.Add(Me.lblResident)
+        Me.Controls.Add(Me.UcAccountFind1)
         Me.Controls.Add(Me.UltraLabel1)
         Me.Controls.Add(Me.cmbJobs)
         Me.Controls.Add(Me.gridResidents)
