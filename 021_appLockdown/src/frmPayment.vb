@@ -95,6 +95,7 @@ Public Class frmPayment
                     .IsActive = True
                     .DateAssigned = Date.Now
                     .DateNextDue = .DateStart
+                    If .PeriodType = AutoTransaction.PeriodTypeEnum.Monthly Then .MonthlyBillDay = .DateStart.Day
                     .UserID = GlobalSettings.CurrentUser.UserID
                     .FacilityID = GlobalSettings.CurrentFacility.FacilityID
                     .DBNew(Nothing)
