@@ -4,7 +4,8 @@ Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
 ''' A resident's scheduled money on the resident account screen: recurring payments made with the
-''' Payments tab's New and posted by the daily run (F4 on the main window).
+''' Payments tab's New and posted by the daily run (F4 on the main window), and a released
+''' resident's payment plan made with Plan Agreement Form and its contact dialog.
 ''' </summary>
 <Collection("Program")>
 Public Class ResidentPaymentsTests
@@ -42,6 +43,60 @@ Public Class ResidentPaymentsTests
             Window.Watch(Sub() GetType(Form1).GetMethod("Form1_KeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Window.MainForm, {Window.MainForm, New KeyEventArgs(Keys.F4)}))
             Assert.Equal(Date.Today, Globals.GlobalSettings.System.LastDailyMaintenance)
             Assert.Equal(1200, Resident.GetPrimaryAccountBalance(OpenSite.Bank.BankAccountID))
+        Finally
+            Window.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub APaymentPlanIsSavedForAReleasedResidentWithTheContactEnteredInItsDialog()
+        Dim Fund As FinancialEntity = OpenSite.OpenEntity("PPF" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.SiteFund, 0)
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("PPR" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 0)
+        Resident.BillInternal(Nothing, Fund, 4000, "Medical", Transaction.BillTypeEnum.SalesFees, CInt(OpenSite.Bank.BankAccountID), 0, Date.Now, Date.Now)
+        Resident.CloseEntity()
+        Dim Window As New ScreenEntries
+        Try
+            Dim Screen As ucInmate = ResidentBillingScreenTests.OpenResidentScreen(Window)
+            GetType(ucInmate).GetMethod("UcInmateFindDropdown1_InmateSelected", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Screen, {Resident, True})
+
+            ' The plan tasks' New opens the agreement: $10.00 a month; its Save asks for the
+            ' resident's address first, then the plan is printed and confirmed as signed.
+            Dim Messages As New List(Of String)
+            ' A dialog already answered is left to close itself, and closed after 6 s; the plan
+            ' tasks close once the agreement has.
+            Dim Done As New Dictionary(Of Form, Integer)
+            Dim NewClicked As Boolean = False
+            Window.OnDialog = Function(f As Form)
+                                  Dim Button As String = "cmdSave"
+                                  If TypeOf f Is frmPaymentPlanTasks Then
+                                      If NewClicked Then Return Not Done.Keys.OfType(Of frmPlanAgreement).Any(Function(a) Not a.Visible)
+                                      NewClicked = True
+                                      Button = "cmdNew"
+                                  ElseIf Done.ContainsKey(f) Then
+                                      Done(f) += 1
+                                      Return Done(f) < 40
+                                  ElseIf TypeOf f Is frmShortContactEdit Then
+                                      For Each Box As String() In {({"txtHomeStreet", "12 Main St"}), ({"txtHomeCity", "Springfield"}), ({"txtHomeState", "IL"}), ({"txtHomeZIP", "62701"}), ({"dtBirthDay", "01/02/1980"})}
+                                          MainWindowTests.Find(Of Control)(f, Box(0)).Text = Box(1)
+                                      Next
+                                  ElseIf TypeOf f Is frmPlanAgreement Then
+                                      MainWindowTests.Find(Of ucIntegerEdit)(f, "nmMonthlyPayAmount").Value = 1000
+                                  Else
+                                      Return ResidentBillingScreenTests.AnswerYes(f, Messages)
+                                  End If
+                                  Done.Add(f, 0)
+                                  Dim Press As Button = MainWindowTests.Find(Of Button)(f, Button)
+                                  f.BeginInvoke(New Action(AddressOf Press.PerformClick))
+                                  Return True
+                              End Function
+            Window.Watch(Sub() ScreenEntries.ClickItem(Screen, MainWindowTests.Find(Of UltraExplorerBar)(Screen, "UltraExplorerBar1"), "Plan Agreement Form"))
+            Assert.Equal({"Did the resident sign the payment plan confirming it?"}, Messages)
+            Dim Plan As PaymentPlan = Resident.GetActivePaymentPlan
+            Assert.Equal(1000, Plan.PaymentAmount)
+            Assert.True(Plan.IsConfirmed)
+            Dim Address As New ContactList
+            Address.DBFind(ContactList.DBFindEnum.ByID, Plan.InmateContactID)
+            Assert.Equal("12 Main St", Address.Item(0).HomeStreet)
         Finally
             Window.Close()
         End Try
