@@ -78,7 +78,7 @@ Public Class DeductionRule
 		_row.IntervalLength = 0
 		_row("DBIntervalType") = CInt(IDeductionRule.IntervalTypeEnum.None)
 		_row.PriorityIndex = 0
-		_row.FacilityID = 0
+		_row.FacilityID = Globals.GlobalSettings.CurrentFacility.FacilityID
 		ds.DeductionRules.AddDeductionRulesRow(_row)
 	End Sub
 
