@@ -1267,7 +1267,9 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             End Get
         End Property
         Public Sub Clear()
+            _grid.ClearingSelection = True
             _grid.ClearSelection()
+            _grid.ClearingSelection = False
         End Sub
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
             Return List().GetEnumerator()
@@ -1982,8 +1984,13 @@ Namespace Global.Infragistics.Win.UltraWinGrid
                 RaiseEvent DoubleClickRow(Me, New DoubleClickRowEventArgs(WrapRow(MyBase.Rows(e.RowIndex))))
             End If
         End Sub
+        ''' <summary>True while the code clears the selection (Selected.Rows.Clear).</summary>
+        Friend ClearingSelection As Boolean
         Protected Overrides Sub OnSelectionChanged(e As EventArgs)
             MyBase.OnSelectionChanged(e)
+            ' The view empties the selection before it selects the row it makes current (a click,
+            ' a key, ActiveRow); Infragistics raises AfterSelectChange once, for the new selection.
+            If SelectionMode = DataGridViewSelectionMode.FullRowSelect AndAlso SelectedRows.Count = 0 AndAlso CurrentCell IsNot Nothing AndAlso Not ClearingSelection Then Return
             If Not _binding Then RaiseEvent AfterSelectChange(Me, New AfterSelectChangeEventArgs())
         End Sub
         Protected Overrides Sub OnCellValidated(e As DataGridViewCellEventArgs)

@@ -5,7 +5,8 @@ Imports Infragistics.Win.UltraWinGrid
 ''' <summary>
 ''' A resident's scheduled money on the resident account screen: recurring payments made with the
 ''' Payments tab's New and posted by the daily run (F4 on the main window), and a released
-''' resident's payment plan made with Plan Agreement Form and its contact dialog.
+''' resident's payment plan made with Plan Agreement Form and its contact dialog, and the pay stub
+''' of a payroll payment chosen in the resident's transactions.
 ''' </summary>
 <Collection("Program")>
 Public Class ResidentPaymentsTests
@@ -97,6 +98,56 @@ Public Class ResidentPaymentsTests
             Dim Address As New ContactList
             Address.DBFind(ContactList.DBFindEnum.ByID, Plan.InmateContactID)
             Assert.Equal("12 Main St", Address.Item(0).HomeStreet)
+        Finally
+            Window.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PayStubShowsTheStubOfThePayrollPaymentChosen()
+        Dim Facility As Integer = Globals.GlobalSettings.CurrentFacility.FacilityID
+        Dim Fund As FinancialEntity = OpenSite.OpenEntity("PSF" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.SiteFund, 5000)
+        Dim Worker As FinancialEntity = OpenSite.OpenEntity("PSW" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 1000)
+        Dim Job As ResidentWorkerJob = New ResidentWorkerJobList().NewResidentWorkerJob
+        Job.Name = "LIBRARY"
+        Job.IsActive = True
+        Job.FacilityID = Facility
+        Job.DBNew()
+        Dim Grade As JobPayGrade = New JobPayGradesList().NewJobPayGrades
+        Grade.JobID = Job.ResidentWorkerJobID
+        Grade.Name = "SHELVER"
+        Grade.PayRateDaily = 200
+        Grade.IsActive = True
+        Grade.DBNew()
+        Dim Assignment As JobAssignment = Worker.CreateJobAssignment(Job, Grade, Facility)
+        Assignment.UnpaidDaysWorked = 2
+        Assignment.DBNew(Nothing)
+        Dim Assignments As New JobAssignmentsList
+        Assignments.DBFind(True, JobAssignmentsList.DBFindEnum.ByID, Assignment.JobAssignmentID, 0)
+        FinancialEntity.PayrollPayments(Transaction.PayrollType.Timesheets, Nothing, Fund, "Payroll", CInt(OpenSite.Bank.BankAccountID), Assignments, Date.Today, Date.Today, Now, Now, "", True)
+        Dim Window As New ScreenEntries
+        Try
+            Dim Screen As ucInmate = ResidentBillingScreenTests.OpenResidentScreen(Window)
+            GetType(ucInmate).GetMethod("UcInmateFindDropdown1_InmateSelected", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Screen, {Worker, True})
+
+            ' The list selects its first transaction; the arrow keys move to the payroll payment.
+            Dim Tabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = MainWindowTests.Find(Of Infragistics.Win.UltraWinTabControl.UltraTabControl)(Screen, "UltraTabControl1")
+            Tabs.SelectedTab = Tabs.Tabs("Transactions")
+            Dim Grid As UltraGrid = MainWindowTests.Find(Of UltraGrid)(MainWindowTests.Find(Of ucTransactionList)(Screen, "UcTransactionList1"), "gridTransactions")
+            Dim Payroll As Integer = Grid.Rows.Cast(Of UltraGridRow).Single(Function(r) CLng(r.Cells("WriteAmount").Value) = 200).Index
+            Dim Press As Action(Of Keys) = Sub(Key) GetType(DataGridView).GetMethod("ProcessDataGridViewKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Grid, {New KeyEventArgs(Key)})
+            Grid.Focus()
+            If Payroll = 0 Then Press(Keys.Down)
+            Press(If(Payroll = 0, Keys.Up, Keys.Down))
+            Assert.Equal(Payroll, Grid.ActiveRow.Index)
+            Dim Messages As New List(Of String)
+            Window.OnDialog = ReportScreenTests.Record(Messages)
+            Window.Watch(Sub() ScreenEntries.ClickItem(Screen, MainWindowTests.Find(Of UltraExplorerBar)(Screen, "UltraExplorerBar1"), "Pay Stub"))
+            Assert.Empty(Messages)
+            Dim Viewer As ucReportViewer = DirectCast(Window.TopScreen(), ucReportViewer)
+            Dim Text As String = String.Join(" ", MainWindowTests.Find(Of GrapeCity.ActiveReports.Viewer.Win.Viewer)(Viewer, "Viewer1").Document.Pages.Select(Function(Page) Page.GetText()))
+            Assert.Contains("Pay Stubs", Text)
+            Assert.Contains(Worker.Name, Text)
         Finally
             Window.Close()
         End Try
