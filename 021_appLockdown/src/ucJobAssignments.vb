@@ -61,11 +61,11 @@ Public Class ucJobAssignments
     End Sub
 
     Private Sub BindResidentGrid()
+        gridResidents.Visible = True
         gridResidents.BeginUpdate()
         gridResidents.DataSource = ResidentsList
         gridResidents.DataBind()
         gridResidents.EndUpdate()
-        gridResidents.Visible = True
     End Sub
 
     Private Sub UcAccountFind1_AccountSelected(ByVal Entity As FinancialEntity, ByVal Committed As Boolean) Handles UcAccountFind1.AccountSelected

@@ -436,7 +436,9 @@ Namespace Global.Infragistics.Win.UltraWinGrid
     Public Class UltraGridGroup
         Public Sub New(key As String, id As Integer)
             Me.Key = key
+            Me.ID = id
         End Sub
+        Friend ID As Integer
         Public Property Key As String
         Public ReadOnly Property Header As New HeaderBase(Me)
         Public ReadOnly Property RowLayoutGroupInfo As New RowLayoutColumnInfo
@@ -682,6 +684,7 @@ Namespace Global.Infragistics.Win.UltraWinGrid
         End Sub
         Public Sub New(key As String, index As Integer, valueList As Object, id As Integer, sortIndicator As Object, autoSize As Object)
             Me.New(key)
+            GroupID = id
         End Sub
         ''' <summary>The designer's unbound column (key and unbound index): no data property binds to it.</summary>
         Public Sub New(key As String, index As Integer)
@@ -691,7 +694,10 @@ Namespace Global.Infragistics.Win.UltraWinGrid
         Public Sub New(key As String, index As Integer, valueList As Object, id As Integer, sortIndex As Integer, a As Integer, b As Integer, sortIndicator As SortIndicator, flag As Boolean)
             Me.New(key)
             _sort = sortIndicator
+            GroupID = id
         End Sub
+        ''' <summary>The designer's group of the column (0 none): a band with groups shows only its groups' columns.</summary>
+        Friend GroupID As Integer
 
         Public Property Key As String
         Public Property Band As UltraGridBand
@@ -820,7 +826,7 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             Dim v As DataGridViewColumn = View
             If v Is Nothing Then Return
             v.HeaderText = Header.Caption
-            v.Visible = Not _hidden
+            v.Visible = Not _hidden AndAlso (Band Is Nothing OrElse Band.Groups.Count = 0 OrElse Band.Groups.All.Cast(Of UltraGridGroup).Any(Function(g) g.ID = GroupID))
             ' The view refuses a width under its minimum, which Infragistics takes.
             If MinWidth > 0 Then v.MinimumWidth = Math.Max(2, Math.Min(MinWidth, 65535))
             If _width > 0 OrElse v.Width < v.MinimumWidth Then v.Width = Math.Max(_width, v.MinimumWidth)
