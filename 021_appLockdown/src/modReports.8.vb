@@ -633,7 +633,8 @@ Partial Module modReports
         Transactions.DBFind(True, If(Main, TransactionList.DBFindEnum.ByEntityID_Primary, TransactionList.DBFindEnum.ByEntityID_ALL), Resident.EntityID, 0, StartDate, EndDate, -1, -1, Banks)
         If Not TypeOf Report Is rptResTransactions Then Report.ShowSpendingBalance = ShowSpendingBalance
         Report.Resident = Resident
-        Report.BankAccounts = Banks
+        ' The transaction-extra reports list the accounts given; with none (all accounts) they keep their own empty list.
+        If Banks IsNot Nothing OrElse TypeOf Report Is rptResTransactions Then Report.BankAccounts = Banks
         Report.Transactions = Transactions
         ShowTitled(Destination, Report, Title, Resident.DisplayNameID & vbCrLf & PeriodSubTitle(StartDate, EndDate, BankAccountID))
     End Sub
@@ -754,11 +755,13 @@ Partial Module modReports
         RunPropertyReceipt(Destination, Resident, ResidentPropertyList.DBFindEnum.ByGUIDRetireBatch, BatchGUID, "Property Retired")
     End Sub
 
-    ''' <summary>A resident's property of one kind posted in the period (or a property group's, with no resident).</summary>
+    ''' <summary>A resident's property of one kind posted in the period (with no resident, a property group's, or what all residents hold).</summary>
     Private Sub RunPropertyList(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Kind As ResidentPropertyList.DBFindEnum, ByVal Title As String, ByVal Resident As FinancialEntity, ByVal Group As PropertyGroup, ByVal StartDate As Date, ByVal EndDate As Date, ByVal InventoryEntityID As Integer)
         Dim Items As New ResidentPropertyList
         If Resident Is Nothing AndAlso Group IsNot Nothing Then
             Items.DBFindByDatePosted(True, ResidentPropertyList.DBFindEnum.ByGroupID, Group.PropertyGroupID, Nothing, StartDate, EndDate, InventoryEntityID)
+        ElseIf Resident Is Nothing Then
+            Items.DBFindByDatePosted(True, ResidentPropertyList.DBFindEnum.AllActiveAssigned, 0, Nothing, StartDate, EndDate, InventoryEntityID)
         Else
             Items.DBFindByDatePosted(True, Kind, Resident.EntityID, Nothing, StartDate, EndDate, InventoryEntityID)
         End If

@@ -39,8 +39,8 @@ Partial Module modReports
     End Sub
 
     ''' <summary>
-    ''' The Wisconsin CR-203 bond form of one bond: the bond, its resident, the bond agency (the
-    ''' bond's secondary entity) and the agency's primary contact.
+    ''' The Wisconsin CR-203 bond form of one bond: the bond, its resident with the resident's primary
+    ''' contact (the defendant's address), and the bond agency (the bond's secondary entity).
     ''' </summary>
     Public Sub WisconsonBondingCR203(ByVal Destination As ViewPrintEnum, ByVal BondTransactionID As Long)
         Dim Bonds As New TransactionList
@@ -50,6 +50,7 @@ Partial Module modReports
         Dim Report As New rptWisconsinBondingCR203
         Entities.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Bonds(0).PrimaryEntityID)
         If Entities.Count > 0 Then Report.Resident = Entities(0)
+        Entities = New FinancialEntityList
         Entities.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Bonds(0).SecEntityID)
         If Entities.Count = 0 Then
             MsgBox("The bond agency of bond " & BondTransactionID & " was not found.", MsgBoxStyle.Exclamation)
@@ -57,8 +58,8 @@ Partial Module modReports
         End If
         Report.Agency = Entities(0)
         Dim Contacts As New ContactList
-        Contacts.DBFind(ContactList.DBFindEnum.ByEntityIDAndType, Entities(0).EntityID, Contact.ContactType.Primary)
-        If Contacts.Count > 0 Then Report.Contact = Contacts(0)
+        Contacts.DBFind(ContactList.DBFindEnum.ByEntityIDAndType, Bonds(0).PrimaryEntityID, Contact.ContactType.Primary)
+        Report.Contact = If(Contacts.Count > 0, Contacts(0), New Contact)
         Report.BondTransactions = Bonds
         Report.Title = "CR-203"
         Report.SubTitle = "Bond " & BondTransactionID

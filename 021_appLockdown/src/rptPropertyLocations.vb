@@ -24,12 +24,16 @@ Partial Public Class rptPropertyLocations
         End Get
         Set(value As ResidentPropertyList)
             _ResidentPropertyList = value
+            _PropertyEnumerator = value.GetEnumerator
         End Set
     End Property
 
     Private Sub Detail_Format(sender As Object, e As EventArgs) Handles Detail.Format
-        Dim residentEntity As FinancialEntity = _Residents.Find(_ResidentProperty.EntityID)
+        ' The engine formats the detail once when there is no item: it is left out then.
+        Detail.Visible = _ResidentProperty IsNot Nothing
         If _ResidentProperty IsNot Nothing Then
+            _Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _ResidentProperty.EntityID)
+            Dim residentEntity As FinancialEntity = _Residents.Find(_ResidentProperty.EntityID)
             ' The three location parts are joined by single spaces, so "A", "3" and "12" print as
             ' "A 3 12".
             lblLocation.Text = _ResidentProperty.Location1 & " " & _ResidentProperty.Location2 & " " & _ResidentProperty.Location3

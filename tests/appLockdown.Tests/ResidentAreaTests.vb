@@ -1,0 +1,199 @@
+Imports System.Reflection
+Imports Infragistics.Win.UltraWinExplorerBar
+Imports Infragistics.Win.UltraWinGrid
+
+''' <summary>
+''' The resident area's jobs through their screens: property received on the property screen and
+''' its reports, the resident screen's Balance Detail and CR-203 reports.
+''' </summary>
+<Collection("Program")>
+Public Class ResidentAreaTests
+
+    Public Sub New(ByVal Program As ProgramFixture)
+    End Sub
+
+    Private Shared Function Unique() As String
+        Return Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+    End Function
+
+    ''' <summary>A new active property group.</summary>
+    Private Shared Function NewGroup() As PropertyGroup
+        Dim Group As PropertyGroup = New PropertyGroupList().NewPropertyGroup
+        Group.GroupName = "LINENS " & Unique()
+        Group.IsActive = True
+        Group.DBNew()
+        Return Group
+    End Function
+
+    ''' <summary>
+    ''' Runs the click with the dialogs noted and gives the text of the report it viewed ("" when no
+    ''' viewer shows); notices of errors (frmMsgPopup) are noted too.
+    ''' </summary>
+    Private Shared Function Viewed(ByVal Window As ScreenEntries, ByVal Click As Action, ByVal Seen As List(Of String)) As String
+        Window.OnDialog = ReportScreenTests.Record(Seen)
+        Window.Watch(Click)
+        For Each Popup As frmMsgPopup In Application.OpenForms.OfType(Of frmMsgPopup).ToArray
+            Seen.Add("Exception " & Popup.Title)
+            Popup.Close()
+        Next
+        Dim Top As Control = Window.TopScreen()
+        If Not TypeOf Top Is ucReportViewer Then Return ""
+        Dim Text As String = String.Join(vbLf, MainWindowTests.Find(Of GrapeCity.ActiveReports.Viewer.Win.Viewer)(Top, "Viewer1").Document.Pages.Select(Function(Page) Page.GetText()))
+        Window.MainForm.DisplayStack.CloseScreen()
+        Return Text
+    End Function
+
+    Private Shared Sub ClickTask(ByVal Screen As ucInmate, ByVal Key As String)
+        ScreenEntries.ClickItem(Screen, MainWindowTests.Find(Of UltraExplorerBar)(Screen, "UltraExplorerBar1"), Key)
+    End Sub
+
+    Private Shared Sub Choose(ByVal Screen As ucInmate, ByVal Resident As FinancialEntity)
+        GetType(ucInmate).GetMethod("UcInmateFindDropdown1_InmateSelected", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Screen, {Resident, True})
+    End Sub
+
+    ''' <summary>
+    ''' Residents › Property › New receives a described item into the property room: it is saved
+    ''' unassigned at the screen's location and listed; Property Reports' Received Property with no
+    ''' resident or group lists what residents received.
+    ''' </summary>
+    <Fact>
+    Public Sub PropertyReceivedOnThePropertyScreenIsSavedAndReported()
+        Dim Locations As New FinancialEntityList
+        Locations.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory)
+        If Locations.Count = 0 Then OpenSite.OpenEntity("Property Room", FinancialEntity.EntityGroupEnum.Inventory, 0)
+        Dim Group As PropertyGroup = NewGroup()
+        Dim Item As String = "WOOL BLANKET " & Unique()
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Try
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Property"))
+            Dim Screen As ucResidentProperty = Assert.IsType(Of ucResidentProperty)(Window.TopScreen())
+            Window.OnDialog = ResidentBillingScreenTests.SaveDialog(Of frmPropertyEdit)(Sub(f)
+                                                                                            MainWindowTests.Find(Of Control)(f, "txtDescription").Text = Item
+                                                                                            MainWindowTests.Find(Of ucIntegerEdit)(f, "nmValue").Value = 1500
+                                                                                            Dim Groups As Infragistics.Win.UltraWinEditors.UltraComboEditor = MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(f, "cmbGroup")
+                                                                                            Groups.SelectedItem = Groups.Items.Cast(Of Infragistics.Win.ValueListItem).Single(Function(i) i.DisplayText = Group.GroupName)
+                                                                                        End Sub, Seen)
+            Window.Watch(Sub() MainWindowTests.Find(Of Button)(Screen, "cmdNew").PerformClick())
+            Assert.Empty(Seen)
+            Dim Grid As UltraGrid = MainWindowTests.Find(Of UltraGrid)(Screen, "gridProperty")
+            Dim Row As UltraGridRow = Grid.Rows.Cast(Of UltraGridRow).Single(Function(r) CStr(r.Cells("ItemDescription").Value) = Item)
+            Assert.Equal(1500L, CLng(Row.Cells("Amount").Value))
+            Assert.Equal(0L, CLng(Row.Cells("EntityID").Value))
+            Dim ID As Object = Row.Cells("ResidentPropertyID").Value
+            Window.MainForm.DisplayStack.CloseScreen()
+
+            ' Given to a resident from the property room, the item is what he received.
+            Dim Resident As FinancialEntity = OpenSite.OpenEntity("PRP" & Unique(), FinancialEntity.EntityGroupEnum.Resident, 0)
+            Dim Received As New ResidentPropertyList
+            Received.DBFind(True, ResidentPropertyList.DBFindEnum.ByPropertyID, ID)
+            Received(0).Assign(CInt(Resident.EntityID), Now, "", Guid.NewGuid)
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "PropertyReports"))
+            Dim Reports As Control = Window.TopScreen()
+            MainWindowTests.Find(Of CheckBox)(Reports, "chkAllProperty").Checked = True
+            MainWindowTests.Find(Of Infragistics.Win.UltraWinSchedule.UltraCalendarCombo)(Reports, "dtStartDate").Value = Today
+            MainWindowTests.Find(Of Infragistics.Win.UltraWinSchedule.UltraCalendarCombo)(Reports, "dtEndDate").Value = Today.AddDays(1)
+            Dim Text As String = Viewed(Window, Sub() MainWindowTests.Find(Of Button)(Reports, "cmdView").PerformClick(), Seen)
+            Assert.True(Text.Contains(Item) AndAlso Text.Contains(Resident.LastName), Text & " " & String.Join("; ", Seen))
+            Assert.Empty(Seen)
+        Finally
+            Window.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The resident screen's View Active Property lists where each item the resident holds is kept;
+    ''' a resident with none gets its headers only, without an error.
+    ''' </summary>
+    <Fact>
+    Public Sub ViewActivePropertyListsTheResidentsItemsAndTheirLocations()
+        Dim Group As PropertyGroup = NewGroup()
+        Dim Holder As FinancialEntity = OpenSite.OpenEntity("APL" & Unique(), FinancialEntity.EntityGroupEnum.Resident, 0)
+        Holder.CreateProperty("WATCH " & Holder.LastName, 2500, CInt(Group.PropertyGroupID), Now, "", "BIN", "7", "2", "")
+        Dim Empty As FinancialEntity = OpenSite.OpenEntity("APN" & Unique(), FinancialEntity.EntityGroupEnum.Resident, 0)
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Try
+            Dim Screen As ucInmate = ResidentBillingScreenTests.OpenResidentScreen(Window)
+            Choose(Screen, Holder)
+            Dim Text As String = Viewed(Window, Sub() ClickTask(Screen, "ViewActiveProperty"), Seen)
+            Dim Line As String = Text.Split(CChar(vbLf)).FirstOrDefault(Function(l) l.Contains("WATCH " & Holder.LastName))
+            Assert.True(Line IsNot Nothing, Text & " " & String.Join("; ", Seen))
+            Assert.Contains("BIN 7 2", Line)
+            Assert.Contains(Holder.LastName, Line.Replace("WATCH " & Holder.LastName, ""))
+            Choose(Screen, Empty)
+            Text = Viewed(Window, Sub() ClickTask(Screen, "ViewActiveProperty"), Seen)
+            Assert.Contains("Booking Date", Text)
+            Assert.DoesNotContain("Label1", Text)
+            Assert.Empty(Seen)
+        Finally
+            Window.Close()
+        End Try
+    End Sub
+
+    ''' <summary>The resident screen's Balance Details lists the resident's transactions (all bank accounts).</summary>
+    <Fact>
+    Public Sub BalanceDetailsListsTheResidentsTransactions()
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("BDT" & Unique(), FinancialEntity.EntityGroupEnum.Resident, 4321)
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Try
+            Dim Screen As ucInmate = ResidentBillingScreenTests.OpenResidentScreen(Window)
+            Choose(Screen, Resident)
+            Dim Text As String = Viewed(Window, Sub() ClickTask(Screen, "Balance Detail"), Seen)
+            Assert.True(Text.Contains("43.21"), Text & " " & String.Join("; ", Seen))
+            Assert.Empty(Seen)
+        Finally
+            Window.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The resident screen's View CR203 on the bond chosen on its Bonds tab fills the form: the
+    ''' county of the bond agency, the defendant and his address, the case number.
+    ''' </summary>
+    <Fact>
+    Public Sub ViewCR203FillsTheFormOfTheChosenBond()
+        Dim Tag As String = Unique()
+        Dim Agency As New FinancialEntity
+        Agency.Name = "Dane" & Tag & " County Clerk"
+        Agency.EntityGroup = FinancialEntity.EntityGroupEnum.SiteFund
+        Agency.IsBondFund = True
+        Agency.IsActive = True
+        Agency.OpenEntity(Globals.GlobalSettings.Database, 0, Nothing, "", False, Now, Now, "", 0, 0, False)
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("CRD" & Tag, FinancialEntity.EntityGroupEnum.Resident, 0)
+        Dim Address As Contact = New ContactList().NewContact
+        Address.EntityID = Resident.EntityID
+        Address.Type = Contact.ContactType.Primary
+        Address.HomeStreet = "12 Lake St"
+        Address.DBNew()
+        Resident.CreateBond(Nothing, Agency, 50000, Transaction.BondTypes.Cash, "", "CASE-" & Tag, "", "", "", "",
+                            False, False, False, "", #1/1/1900#, "", 0, Now, Now, "", 0, 0, False, #1/1/1900#)
+        ' The Bonds tab shows with the bond options; its total reads money in the English (US)
+        ' culture the program starts with.
+        Dim Saved As Boolean = Globals.GlobalSettings.UserOptions.BondOptionsEnabled
+        Dim Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Globals.GlobalSettings.UserOptions.BondOptionsEnabled = True
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Try
+            Dim Screen As ucInmate = ResidentBillingScreenTests.OpenResidentScreen(Window)
+            Choose(Screen, Resident)
+            Dim Tabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = MainWindowTests.Find(Of Infragistics.Win.UltraWinTabControl.UltraTabControl)(Screen, "UltraTabControl1")
+            Tabs.SelectedTab = Tabs.Tabs("Bonds")
+            Assert.Single(MainWindowTests.Find(Of UltraGrid)(Screen, "gridBonds").Rows.Cast(Of UltraGridRow)).Selected = True
+            Dim Text As String = Viewed(Window, Sub() ClickTask(Screen, "View CR203"), Seen)
+            Assert.True(Text.Contains("CASE-" & Tag), Text & " " & String.Join("; ", Seen))
+            Assert.Contains("Dane" & Tag, Text)
+            Assert.Contains("CRD" & Tag, Text)
+            Assert.Contains("12 Lake St", Text)
+            Assert.Empty(Seen)
+        Finally
+            Window.Close()
+            Threading.Thread.CurrentThread.CurrentCulture = Culture
+            Globals.GlobalSettings.UserOptions.BondOptionsEnabled = Saved
+        End Try
+    End Sub
+
+End Class
