@@ -53,8 +53,9 @@ Public Class frmJobAssignmentEdit
                 If Facility.FacilityID = _Assignment.FacilityID Then lblFacilityName.Text = Facility.Name
             Next
 
-            ' 1/1/1900 marks an unset assignment date, so an unsaved assignment defaults to today.
-            If _Assignment.DateAssigned = "1/1/1900" Then
+            ' 1/1/1900, or the 12/30/1899 a new JobAssignment starts with, marks an unset
+            ' assignment date, so an unsaved assignment defaults to today.
+            If _Assignment.DateAssigned <= "1/1/1900" Then
                 dtDateAssigned.Value = Date.Today.ToShortDateString
             Else
                 dtDateAssigned.Value = _Assignment.DateAssigned

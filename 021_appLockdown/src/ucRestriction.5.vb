@@ -132,6 +132,9 @@ Partial Public Class ucRestriction
         End If
 
         LoadTotalTypes()
+        ' The account combos hold their items before New resets them (a site with no restriction
+        ' selects none, which loads them).
+        LoadBankAccounts()
         UpdateDisplay()
     End Sub
 

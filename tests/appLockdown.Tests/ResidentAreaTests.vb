@@ -196,4 +196,100 @@ Public Class ResidentAreaTests
         End Try
     End Sub
 
+    ''' <summary>Lets the window's timers run for the time given, its dialogs watched.</summary>
+    Private Shared Sub Pump(ByVal Window As ScreenEntries, ByVal Milliseconds As Integer)
+        Window.Watch(Sub()
+                         Dim Until As Date = Now.AddMilliseconds(Milliseconds)
+                         While Now < Until
+                             Application.DoEvents()
+                             Threading.Thread.Sleep(20)
+                         End While
+                     End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Residents › Restrictions on a new site (no restriction yet): two new restrictions, each named
+    ''' and saved once the screen's refresh has ended, are saved.
+    ''' </summary>
+    <Fact>
+    Public Sub TwoRestrictionsAreSavedOnTheRestrictionsScreen()
+        ResidentScreenTests.OnANewSite("RESTRICTIONS", AddressOf SaveTwoRestrictions)
+    End Sub
+
+    Private Shared Sub SaveTwoRestrictions()
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Window.OnDialog = ReportScreenTests.Record(Seen)
+        Try
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Restrictions"))
+            Dim Screen As Control = Window.TopScreen()
+            Assert.Equal("ucRestriction", Screen.GetType.Name)
+            Pump(Window, 1500)
+            Assert.Empty(Seen)
+            Dim Names As String() = {"NIGHT " & Unique(), "WEEKEND " & Unique()}
+            For Each Name As String In Names
+                Window.Watch(Sub() MainWindowTests.Find(Of Button)(Screen, "cmdCreateNewRestriction").PerformClick())
+                Pump(Window, 500)
+                MainWindowTests.Find(Of Control)(Screen, "txtName").Text = Name
+                Window.Watch(Sub() MainWindowTests.Find(Of Button)(Screen, "cmdSave").PerformClick())
+                Pump(Window, 500)
+            Next
+            Assert.Empty(Seen)
+            Dim Saved As New RestrictionList
+            Saved.DBFind(RestrictionList.DBFindEnum.All, 0)
+            For Each Name As String In Names
+                Assert.Contains(Name, Saved.Cast(Of Restriction).Select(Function(r) r.Name))
+            Next
+        Finally
+            Window.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Resident Payroll › Assignment Edit: the resident found through the screen's find box (his ID
+    ''' typed), New assigns him a job (for all facilities, as the job screen makes it) and a pay
+    ''' grade from the day, and the screen lists the assignment.
+    ''' </summary>
+    <Fact>
+    Public Sub AnAssignmentIsSavedOnTheAssignmentEditScreen()
+        Dim Worker As FinancialEntity = OpenSite.OpenEntity("6" & New Random().Next(1000000, 9999999), FinancialEntity.EntityGroupEnum.Resident, 0)
+        Dim Job As ResidentWorkerJob = New ResidentWorkerJobList().NewResidentWorkerJob
+        Job.Name = "KITCHEN " & Unique()
+        Job.IsActive = True
+        Job.DBNew()
+        Dim Grade As JobPayGrade = New JobPayGradesList().NewJobPayGrades
+        Grade.JobID = Job.ResidentWorkerJobID
+        Grade.Name = "COOK"
+        Grade.GradeLevel = 1
+        Grade.PayRateDaily = 400
+        Grade.IsActive = True
+        Grade.DBNew()
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Try
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "JobEdit"))
+            Dim Screen As ucResidentJobEdit = Assert.IsType(Of ucResidentJobEdit)(Window.TopScreen())
+            Dim Find As ucAccountFind = MainWindowTests.Find(Of ucAccountFind)(Screen, "UcAccountFind1")
+            Window.OnDialog = ReportScreenTests.Record(Seen)
+            Find.Text = Worker.ResidentIDString
+            Window.Watch(Sub() Find.FindResident(Worker.ResidentIDString, True, True))
+            Pump(Window, 300)
+            Assert.Empty(Seen)
+            Window.OnDialog = ResidentBillingScreenTests.SaveDialog(Of frmJobAssignmentEdit)(Sub(f)
+                                                                                                  Dim Jobs As Infragistics.Win.UltraWinEditors.UltraComboEditor = MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(f, "cmbJob")
+                                                                                                  Jobs.SelectedItem = Jobs.Items.Cast(Of Infragistics.Win.ValueListItem).Single(Function(i) i.DisplayText = Job.Name)
+                                                                                                  f.GetType.GetMethod("LoadPayGrades", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Nothing)
+                                                                                                  MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(f, "cmbPayGrade").SelectedIndex = 0
+                                                                                              End Sub, Seen)
+            Window.Watch(Sub() MainWindowTests.Find(Of Button)(Screen, "cmdNewJobAssignment").PerformClick())
+            Assert.Empty(Seen)
+            Dim Row As UltraGridRow = Assert.Single(MainWindowTests.Find(Of UltraGrid)(Screen, "gridJobs").Rows.Cast(Of UltraGridRow))
+            Assert.Equal(Job.Name, CStr(Row.Cells("JobName").Value))
+            Assert.Equal(Worker.EntityID, CLng(Row.Cells("EntityID").Value))
+            Assert.Equal(Today, CDate(Row.Cells("DateAssigned").Value).Date)
+        Finally
+            Window.Close()
+        End Try
+    End Sub
+
 End Class
