@@ -51,7 +51,7 @@ Public Class frmResidentMerge
             f.dbfind(RestrictionList.DBFindEnum.ByID, Globals.GlobalSettings.UserOptions.PrimaryResidentRestriction)
             ' Only residents under the user's primary resident restriction are loaded, so both IDs
             ' must appear in this list for the accounts to count as being in the same facility.
-            residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.EntityName, FinancialEntity.EntityGroupEnum.Resident, Nothing, Nothing, f, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
+            residents.DBFindByRestriction(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident, Nothing, Nothing, f, clDatabase.SearchParameterGroup.LogicalOperationEnum.AndOperation)
 
             'If the resident list doesn't include the accounts, then they are in different facilities.
             If residents.Find(_TargetAccount.EntityID) Is Nothing OrElse _

@@ -196,15 +196,18 @@ Public Class ResidentAreaTests
         End Try
     End Sub
 
+    ''' <summary>Lets the window's timers run for the time given.</summary>
+    Private Shared Sub Pause(ByVal Milliseconds As Integer)
+        Dim Until As Date = Now.AddMilliseconds(Milliseconds)
+        While Now < Until
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+    End Sub
+
     ''' <summary>Lets the window's timers run for the time given, its dialogs watched.</summary>
     Private Shared Sub Pump(ByVal Window As ScreenEntries, ByVal Milliseconds As Integer)
-        Window.Watch(Sub()
-                         Dim Until As Date = Now.AddMilliseconds(Milliseconds)
-                         While Now < Until
-                             Application.DoEvents()
-                             Threading.Thread.Sleep(20)
-                         End While
-                     End Sub)
+        Window.Watch(Sub() Pause(Milliseconds))
     End Sub
 
     ''' <summary>
@@ -288,6 +291,70 @@ Public Class ResidentAreaTests
             Assert.Equal(Worker.EntityID, CLng(Row.Cells("EntityID").Value))
             Assert.Equal(Today, CDate(Row.Cells("DateAssigned").Value).Date)
         Finally
+            Window.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Residents › Merge Accounts on a new site: two residents made on the resident screen (each a new
+    ''' ID typed in its find box, with intake money) are chosen in the dialog's find boxes and merged:
+    ''' the target holds both balances (the receipt's print fails here: no printer).
+    ''' </summary>
+    <Fact>
+    Public Sub TwoResidentsMadeOnTheResidentScreenAreMerged()
+        ResidentScreenTests.OnANewSite("MERGE", AddressOf MergeTwoResidents)
+    End Sub
+
+    Private Shared Sub MergeTwoResidents()
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Try
+            Dim Screen As ucInmate = ResidentBillingScreenTests.OpenResidentScreen(Window)
+            Dim Made As New List(Of FinancialEntity)
+            For Each Cents As Long In {1000, 500}
+                Dim ID As String = "7" & New Random().Next(1000000, 9999999).ToString
+                Dim Find As ucAccountFind = MainWindowTests.Find(Of ucAccountFind)(Screen, "UcAccountFind1")
+                Find.Text = ID
+                Window.Watch(Sub() Find.FindResident(ID, True, True))
+                MainWindowTests.Find(Of Control)(Screen, "txtFirstName").Text = "Jane"
+                MainWindowTests.Find(Of Control)(Screen, "txtLastName").Text = "Doe" & ID
+                MainWindowTests.Find(Of ucIntegerEdit)(Screen, "nmIntakeAmount").Value = Cents
+                Window.Watch(Sub() MainWindowTests.Find(Of Button)(Screen, "cmdSave").PerformClick())
+                Made.Add(Screen.Inmate)
+            Next
+            Window.MainForm.DisplayStack.CloseScreen()
+            Dim Chosen As Boolean = False
+            Dim Waited As Integer = 0
+            Window.OnDialog = Function(f As Form)
+                                  If Not TypeOf f Is frmResidentMerge Then Return ReportScreenTests.Record(Seen)(f)
+                                  ' Merged, the dialog closes itself; one still open after 6 s is closed.
+                                  Waited += 1
+                                  If Chosen Then Return Waited < 40
+                                  Chosen = True
+                                  f.BeginInvoke(New Action(Sub()
+                                                               For i As Integer = 0 To 1
+                                                                   Dim Find As ucAccountFind = MainWindowTests.Find(Of ucAccountFind)(f, If(i = 0, "ucStartAccount", "ucTargetAccount"))
+                                                                   ' Entered first (entering clears the box), then the ID typed.
+                                                                   Find.Focus()
+                                                                   Pause(300)
+                                                                   Find.Text = Made(i).ResidentIDString
+                                                                   Find.FindResident(Made(i).ResidentIDString, True, True)
+                                                                   ' The find box hands the account on through a 10 ms timer.
+                                                                   Pause(300)
+                                                               Next
+                                                               MainWindowTests.Find(Of Button)(f, "cmdSave").PerformClick()
+                                                           End Sub))
+                                  Return True
+                              End Function
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Merge Accounts"))
+            Assert.True(Chosen)
+            Assert.Empty(Seen.Where(Function(m) m.StartsWith("MessageBoxForm")))
+            Assert.Equal(0, Made(0).GetPrimaryAccountBalance(OpenSite.Bank.BankAccountID))
+            Assert.Equal(1500, Made(1).GetPrimaryAccountBalance(OpenSite.Bank.BankAccountID))
+        Finally
+            For Each Popup As frmMsgPopup In Application.OpenForms.OfType(Of frmMsgPopup).ToArray
+                Popup.Close()
+            Next
             Window.Close()
         End Try
     End Sub
