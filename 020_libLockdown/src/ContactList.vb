@@ -73,7 +73,8 @@ Public Class ContactList
         End If
         _iCurrentRow = 0
         Select Case Type
-            Case DBFindEnum.ByEntityIDAndType
+            ' An entity's contacts of one type, as ByEntityID is called with a type.
+            Case DBFindEnum.ByEntityIDAndType, DBFindEnum.ByEntityID
                 db.AddSelectParameter("EntityID", Value1)
                 db.AddSelectParameter("Type", Value2)
                 ' ContactID has no test here and only sets ascending order, so FindPrimary and

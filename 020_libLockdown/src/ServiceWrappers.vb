@@ -253,6 +253,12 @@ Public Class ServiceWrappers
       ' No wrapper is used here. The caller gets the WCF client itself and so must close it, or
       ' abort it after a fault.
       Dim Client As New TokenizedDebitCardsService.TokenizedDebitCardsClient(WSHttpBinding, EndpointAddress)
+      ' Mono's WSHttpBinding opens a transaction scope on the thread when its channel factory opens
+      ' and never ends it: the client is opened here and the thread keeps the transaction it had, so
+      ' the database connections opened after a card call don't ask to join that transaction.
+      Dim Ambient As System.Transactions.Transaction = System.Transactions.Transaction.Current
+      Client.Open()
+      System.Transactions.Transaction.Current = Ambient
       Return Client
     End If
   End Function

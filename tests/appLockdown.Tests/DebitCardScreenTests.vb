@@ -172,6 +172,35 @@ Public Class DebitCardScreenTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Debit Disburse on the resident screen: Save asks for the recipient once, opens the swipe
+    ''' dialog, the card's swipe (or scan) is entered, and the card is loaded.
+    ''' </summary>
+    Private Shared Sub Disburse(ByVal Window As ScreenEntries, ByVal Screen As ucInmate, ByVal Card As String, ByVal Messages As List(Of String))
+        Dim Clicks As Integer = 0
+        Window.OnDialog = Function(f As Form)
+                              If TypeOf f Is frmDebitDisburse Then
+                                  Dim Swiped As Boolean = MainWindowTests.Find(Of Button)(f, "cmdSave").Text = "Save"
+                                  If Clicks = 0 OrElse (Clicks = 1 AndAlso Swiped) Then
+                                      If Clicks = 0 Then
+                                          MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(f, "cmbContactSelect").SelectedIndex = 0
+                                          MainWindowTests.Find(Of Control)(f, "txtComment").Text = "Released"
+                                      End If
+                                      Clicks += 1
+                                      f.BeginInvoke(New Action(AddressOf MainWindowTests.Find(Of Button)(f, "cmdSave").PerformClick))
+                                  End If
+                                  Return True
+                              ElseIf TypeOf f Is frmDebitSwipe Then
+                                  Dim Swipe As Control = MainWindowTests.Find(Of Control)(f, "txtSwipe")
+                                  Swipe.Text = Card
+                                  GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Swipe, {New KeyPressEventArgs(ControlChars.Cr)})
+                                  Return True
+                              End If
+                              Return Noted(f, Messages)
+                          End Function
+        Window.Watch(Sub() ScreenEntries.ClickItem(Screen, MainWindowTests.Find(Of UltraExplorerBar)(Screen, "UltraExplorerBar1"), "Debit Disburse"))
+    End Sub
+
     <Fact>
     Public Sub DebitDisburseReleasesTheBalanceToASwipedCard()
         Service("4000000000000037")
@@ -183,29 +212,7 @@ Public Class DebitCardScreenTests
         Try
             Dim Screen As ucInmate = ResidentBillingScreenTests.OpenResidentScreen(Window)
             Invoke(Screen, "UcInmateFindDropdown1_InmateSelected", r, True)
-            ' Save asks for the recipient once, opens the swipe dialog, and after the swipe loads the card.
-            Dim Clicks As Integer = 0
-            Window.OnDialog = Function(f As Form)
-                                  If TypeOf f Is frmDebitDisburse Then
-                                      Dim Swiped As Boolean = MainWindowTests.Find(Of Button)(f, "cmdSave").Text = "Save"
-                                      If Clicks = 0 OrElse (Clicks = 1 AndAlso Swiped) Then
-                                          If Clicks = 0 Then
-                                              MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(f, "cmbContactSelect").SelectedIndex = 0
-                                              MainWindowTests.Find(Of Control)(f, "txtComment").Text = "Released"
-                                          End If
-                                          Clicks += 1
-                                          f.BeginInvoke(New Action(AddressOf MainWindowTests.Find(Of Button)(f, "cmdSave").PerformClick))
-                                      End If
-                                      Return True
-                                  ElseIf TypeOf f Is frmDebitSwipe Then
-                                      Dim Swipe As Control = MainWindowTests.Find(Of Control)(f, "txtSwipe")
-                                      Swipe.Text = "%B4000000000000037^DOE/JOHN^2912101000000000000?;4000000000000037=29121010000000000000?"
-                                      GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Swipe, {New KeyPressEventArgs(ControlChars.Cr)})
-                                      Return True
-                                  End If
-                                  Return Noted(f, Messages)
-                              End Function
-            Window.Watch(Sub() ScreenEntries.ClickItem(Screen, MainWindowTests.Find(Of UltraExplorerBar)(Screen, "UltraExplorerBar1"), "Debit Disburse"))
+            Disburse(Window, Screen, "%B4000000000000037^DOE/JOHN^2912101000000000000?;4000000000000037=29121010000000000000?", Messages)
 
             Assert.True(Messages.Any(Function(m) m.Contains("4000000000000037 loaded with " & modMisc.MoneyFormat(4500))), String.Join(vbLf, Messages))
             Assert.Equal(4500, CardBalance("4000000000000037"))
@@ -237,12 +244,13 @@ Public Class DebitCardScreenTests
     End Sub
 
     ''' <summary>
-    ''' The Caldenex Balance Transfer (to the card only) against the tokenized card service stand-in,
-    ''' on https with the certificate its script makes and has Mono trust: the program's binding and
-    ''' checks stay as they are.
+    ''' Runs the work against the tokenized card service stand-in (https, with the certificate its
+    ''' script makes and has Mono trust: the program's binding and checks stay as they are) on a
+    ''' Caldenex site with the barcode scanner option, a debit agency fund, a work-release card group
+    ''' and card billing fund, in the English (US) culture the program runs with (the loads send MoneyFormat's text
+    ''' less its "$"; the dialogs' message loop takes the default culture).
     ''' </summary>
-    <Fact>
-    Public Sub CaldenexBalanceTransferLoadsTheWorkReleaseCard()
+    Private Shared Sub OnCaldenexSite(ByVal Work As Action(Of DebitCardService.TokenizedDebitCardServer, PropertyGroup, ScreenEntries, List(Of String)))
         Dim Folder As String = AppDomain.CurrentDomain.BaseDirectory
         Using Trust As Process = Process.Start(New ProcessStartInfo("bash", """" & Path.Combine(Folder, "trust-certificate.sh") & """ """ & Folder & """") With {.UseShellExecute = False})
             Trust.WaitForExit()
@@ -250,50 +258,141 @@ Public Class DebitCardScreenTests
         End Using
         Using Tokenized As New DebitCardService.TokenizedDebitCardServer(0, Path.Combine(Folder, "tokenized.pfx"))
             Dim Library As Integer = Globals.GlobalSettings.UserOptions.DebitCardLibrary
-            ' The loads send MoneyFormat's text less its "$": the program runs with an English (US)
-            ' culture, which the dialogs' message loop takes from the default.
+            Dim Scanner As Boolean = Globals.GlobalSettings.UserOptions.DebitCardBarcodeScanner
             Dim Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
             Dim DefaultCulture As Globalization.CultureInfo = Globalization.CultureInfo.DefaultThreadCurrentCulture
             Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
             Globalization.CultureInfo.DefaultThreadCurrentCulture = Threading.Thread.CurrentThread.CurrentCulture
             Dim Window As New ScreenEntries
-            Dim Messages As New List(Of String)
             Try
-                Dim Proxy As String = "CX" & Unique()
-                Tokenized.Issue(Proxy)
                 Globals.GlobalSettings.UserOptions.DebitCardLibrary = ModGeneral.DebitLibrary.Caldenex
+                Globals.GlobalSettings.UserOptions.DebitCardBarcodeScanner = True
                 Globals.GlobalSettings.UserOptions.TokenizedDebitServiceEndpoint = Tokenized.Url
+                Globals.GlobalSettings.UserOptions.DebitAgencyFundID = OpenSite.OpenEntity("DEBIT " & Unique(), FinancialEntity.EntityGroupEnum.SiteFund, 0).EntityID
                 Globals.GlobalSettings.UserOptions.WRDebitCardBillingFund = CInt(OpenSite.OpenEntity("WR CARD " & Unique(), FinancialEntity.EntityGroupEnum.SiteFund, 0).EntityID)
                 Globals.GlobalSettings.LoadSiteFunds()
-                CardGroup()
-                Dim r As FinancialEntity = Resident(6000)
-                r.SocialSecurityID = "123456789"
-                r.Birthday = #3/4/1985#
-                r.DBUpdate()
-                ' Enrolment registers the card with the vendor and gives it to the resident.
-                DebitCardsTokenized.RegisterPerDiemCard(Proxy, r, Nothing)
-                Dim Screen As ucInmate = ResidentBillingScreenTests.OpenResidentScreen(Window)
-                Invoke(Screen, "UcInmateFindDropdown1_InmateSelected", r, True)
-
-                Assert.Equal(modMisc.MoneyFormat(0), Transfer(Window, Screen, Messages, False, 2500))
-                Assert.Empty(Messages)
-                Assert.Equal(2500L, DebitCardsTokenized.GetCardBalanceLong(Proxy))
-                Assert.Equal(3500L, Balance(r))
-                Assert.Equal(modMisc.MoneyFormat(2500), Transfer(Window, Screen, Messages, False, 1000))
-                Assert.Equal(3500L, DebitCardsTokenized.GetCardBalanceLong(Proxy))
-                Assert.Equal(2500L, Balance(r))
-                Assert.Empty(Messages)
+                Work(Tokenized, CardGroup(), Window, New List(Of String))
             Finally
-                ' Mono's WCF opens a TransactionScope when a WSHttpBinding client's factory opens and
-                ' never ends it, so a database connection opened later on this thread would ask to
-                ' join a distributed transaction, which the SQL Server stand-in refuses.
-                Transactions.Transaction.Current = Nothing
                 Globals.GlobalSettings.UserOptions.DebitCardLibrary = Library
+                Globals.GlobalSettings.UserOptions.DebitCardBarcodeScanner = Scanner
                 Threading.Thread.CurrentThread.CurrentCulture = Culture
                 Globalization.CultureInfo.DefaultThreadCurrentCulture = DefaultCulture
                 Close(Window)
             End Try
         End Using
+    End Sub
+
+    ''' <summary>A resident with money, a primary contact, SSN and birthday, chosen on the resident screen.</summary>
+    Private Shared Function CardHolder(ByVal Window As ScreenEntries, ByVal Cents As Long, ByRef Screen As ucInmate) As FinancialEntity
+        Dim r As FinancialEntity = Resident(Cents)
+        r.SocialSecurityID = "123456789"
+        r.Birthday = #3/4/1985#
+        r.DBUpdate()
+        Screen = ResidentBillingScreenTests.OpenResidentScreen(Window)
+        Invoke(Screen, "UcInmateFindDropdown1_InmateSelected", r, True)
+        Return r
+    End Function
+
+    ''' <summary>
+    ''' The Caldenex work-release card, Options' barcode scanner option on: the resident screen's
+    ''' Enroll lists the resident's primary contact and registers the scanned per diem card to him,
+    ''' Move Money loads it, Void Per Diem Card moves what is on it back. The program then goes on in
+    ''' the same thread: another resident is opened and receives money.
+    ''' </summary>
+    <Fact>
+    Public Sub CaldenexCardIsEnrolledLoadedAndVoidedAndTheProgramGoesOn()
+        OnCaldenexSite(Sub(Tokenized, Group, Window, Messages)
+                           Dim Proxy As String = "CX" & Unique()
+                           Tokenized.Issue(Proxy)
+                           Dim Screen As ucInmate = Nothing
+                           Dim r As FinancialEntity = CardHolder(Window, 6000, Screen)
+                           Dim Other As FinancialEntity = Resident(0)
+
+                           ' Enroll: the contact listed, Save opens the scan, the scanned card is
+                           ' registered; the direct deposit card's scan that follows is cancelled.
+                           Dim Listed As Integer = -1
+                           Dim Waited As Integer = 0
+                           Window.OnDialog = Function(f As Form)
+                                                 If TypeOf f Is frmWRDebitEnroll Then
+                                                     If Listed < 0 Then
+                                                         Listed = MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(f, "cmbResidentContacts").Items.Count
+                                                         f.BeginInvoke(New Action(AddressOf MainWindowTests.Find(Of Button)(f, "cmdSave").PerformClick))
+                                                     End If
+                                                     Waited += 1
+                                                     Return Waited < 40
+                                                 ElseIf TypeOf f Is frmDebitSwipe Then
+                                                     If MainWindowTests.Find(Of ucDebitCardRelease)(f, "UcDebitCardRelease1").SwipeMode <> ucDebitCardRelease.SwipeModes.PerDiemSignup Then Return False
+                                                     Dim Scan As Control = MainWindowTests.Find(Of Control)(f, "txtSwipe")
+                                                     Scan.Text = Proxy
+                                                     GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Scan, {New KeyPressEventArgs(ControlChars.Cr)})
+                                                     Return True
+                                                 End If
+                                                 Return Noted(f, Messages)
+                                             End Function
+                           Window.Watch(Sub() ScreenEntries.ClickItem(Screen, MainWindowTests.Find(Of UltraExplorerBar)(Screen, "UltraExplorerBar1"), "Enroll"))
+                           Assert.Equal(1, Listed)
+                           Assert.Contains("MessageBoxForm [Per Diem Card Registered]", Messages)
+                           Assert.Equal(Proxy, Assert.Single(r.GetActivePropertyByGroup(CInt(Group.PropertyGroupID)).Cast(Of ResidentProperty)).ItemNumber)
+
+                           ' To the card, and back when the card is voided.
+                           Messages.Clear()
+                           Assert.Equal(modMisc.MoneyFormat(0), Transfer(Window, Screen, Messages, False, 2500))
+                           Assert.Equal(2500L, DebitCardsTokenized.GetCardBalanceLong(Proxy))
+                           Assert.Equal(3500L, Balance(r))
+                           Window.OnDialog = Function(f) Noted(f, Messages)
+                           Window.Watch(Sub() ScreenEntries.ClickItem(Screen, MainWindowTests.Find(Of UltraExplorerBar)(Screen, "UltraExplorerBar1"), "VoidPerDiemCard"))
+                           Assert.Contains("MessageBoxForm [The per diem card has been voided.]", Messages)
+                           Assert.Equal(0L, DebitCardsTokenized.GetCardBalanceLong(Proxy))
+                           Assert.Equal(6000L, Balance(r))
+
+                           ' The program goes on. The thread keeps no transaction of the card service's
+                           ' client: a database connection opened now would join it (its writes left
+                           ' uncommitted, holding the database's lock; a second one refused). Another
+                           ' resident opened receives $10.00.
+                           Assert.Null(Transactions.Transaction.Current)
+                           Invoke(Screen, "UcInmateFindDropdown1_InmateSelected", Other, True)
+                           Assert.Equal(Other.EntityID, Screen.Inmate.EntityID)
+                           Window.OnDialog = ResidentBillingScreenTests.SaveDialog(Of frmAdd)(Sub(f)
+                                                                                                  MainWindowTests.Find(Of ucAdd)(f, "UcAdd1").Amount = 1000
+                                                                                                  MainWindowTests.Find(Of ucAdd)(f, "UcAdd1").Comment = "Family deposit"
+                                                                                              End Sub, Messages)
+                           Window.Watch(Sub() ScreenEntries.ClickItem(Screen, MainWindowTests.Find(Of UltraExplorerBar)(Screen, "UltraExplorerBar1"), "Receive Money"))
+                           Assert.Equal(1000L, Balance(Other))
+                       End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Debit Disburse to a scanned Caldenex card loads it with the resident's balance; the release
+    ''' voided on Fix Mistakes unloads the card (its payment's void) and gives the resident the money
+    ''' back.
+    ''' </summary>
+    <Fact>
+    Public Sub CaldenexDisburseToAScannedCardIsRefundedWhenVoided()
+        OnCaldenexSite(Sub(Tokenized, Group, Window, Messages)
+                           Dim Proxy As String = "CX" & Unique()
+                           Tokenized.Issue(Proxy)
+                           Dim Screen As ucInmate = Nothing
+                           Dim r As FinancialEntity = CardHolder(Window, 4500, Screen)
+                           Disburse(Window, Screen, Proxy, Messages)
+                           Assert.True(4500L = DebitCardsTokenized.GetCardBalanceLong(Proxy), String.Join(vbLf, Messages))
+                           Assert.Equal(0L, Balance(r))
+
+                           Dim Releases As New DebitReleaseList
+                           Releases.DBFind(True, DebitReleaseList.DBFindEnum.ByDatePostedAndEntityID, r.EntityID, Today.AddDays(-1), Today.AddDays(2))
+                           Dim Bill As Long = Assert.Single(Releases.Cast(Of DebitRelease)).TransactionID
+                           Window.MainForm.DisplayStack.CloseScreen()
+                           ScreenEntries.ClickItem(Window.MainForm, MainWindowTests.Find(Of UltraExplorerBar)(Window.MainForm, "UltraExplorerBar1"), "Fix Mistakes")
+                           Dim List As ucVoidTransaction = DirectCast(Window.TopScreen(), ucVoidTransaction)
+                           MainWindowTests.Find(Of Infragistics.Win.UltraWinGrid.UltraGrid)(List, "gridTransactions").Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(
+                               Function(Row) CLng(Row.Cells("TransactionID").Value) = Bill).Selected = True
+                           Window.Watch(Sub() MainWindowTests.Find(Of Button)(List, "cmdFix").PerformClick())
+                           Dim Fix As ucFixTransaction = DirectCast(Window.TopScreen(), ucFixTransaction)
+                           MainWindowTests.Find(Of Control)(Fix, "txtComment").Text = "Wrong card"
+                           Window.OnDialog = Function(f) Noted(f, Messages)
+                           Window.Watch(Sub() MainWindowTests.Find(Of Button)(Fix, "cmdVoid").PerformClick())
+                           Assert.True(0L = DebitCardsTokenized.GetCardBalanceLong(Proxy), String.Join(vbLf, Messages))
+                           Assert.Equal(4500L, Balance(r))
+                       End Sub)
     End Sub
 
 End Class
