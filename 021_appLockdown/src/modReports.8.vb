@@ -633,7 +633,8 @@ Partial Module modReports
         Transactions.DBFind(True, If(Main, TransactionList.DBFindEnum.ByEntityID_Primary, TransactionList.DBFindEnum.ByEntityID_ALL), Resident.EntityID, 0, StartDate, EndDate, -1, -1, Banks)
         If Not TypeOf Report Is rptResTransactions Then Report.ShowSpendingBalance = ShowSpendingBalance
         Report.Resident = Resident
-        ' The transaction-extra reports list the accounts given; with none (all accounts) they keep their own empty list.
+        ' The transaction-extra reports read the accounts given; with none (all accounts) they keep
+        ' their own empty list.
         If Banks IsNot Nothing OrElse TypeOf Report Is rptResTransactions Then Report.BankAccounts = Banks
         Report.Transactions = Transactions
         ShowTitled(Destination, Report, Title, Resident.DisplayNameID & vbCrLf & PeriodSubTitle(StartDate, EndDate, BankAccountID))

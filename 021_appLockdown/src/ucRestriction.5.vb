@@ -132,8 +132,8 @@ Partial Public Class ucRestriction
         End If
 
         LoadTotalTypes()
-        ' The account combos hold their items before New resets them (a site with no restriction
-        ' selects none, which loads them).
+        ' The account combos get their items here too: only choosing a listed restriction loaded
+        ' them, and New, on a site with none yet, resets them to No Override.
         LoadBankAccounts()
         UpdateDisplay()
     End Sub

@@ -4,7 +4,8 @@ Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
 ''' The resident area's jobs through their screens: property received on the property screen and
-''' its reports, the resident screen's Balance Detail and CR-203 reports.
+''' its reports, the resident screen's Balance Details and CR-203 reports, restrictions, a job
+''' assignment on Assignment Edit, and two residents merged.
 ''' </summary>
 <Collection("Program")>
 Public Class ResidentAreaTests
