@@ -132,6 +132,9 @@ Partial Public Class ucRestriction
         End If
 
         LoadTotalTypes()
+        ' The account combos get their items here too: only choosing a listed restriction loaded
+        ' them, and New, on a site with none yet, resets them to No Override.
+        LoadBankAccounts()
         UpdateDisplay()
     End Sub
 
