@@ -35,6 +35,13 @@ Partial Public Class TransactionList
                 db.AddJoinParameter("Transactions.TransactionID", "TransactionDetails.TransactionID")
                 db.AddSelectParameter("Transactions.TransactionID", Value1)
 
+            Case DBFindEnum.UncountedCashByDrawer
+                ' The cash the drawer Value1 took in or paid out that no count has taken yet: the
+                ' types DBSum's UncountedCashByDrawer adds up.
+                db.AddSelectParameter("TransactionType", "(" & String.Join(Of Integer)(",", {CInt(Transaction.TransactionType.Add), CInt(Transaction.TransactionType.AddVoid), CInt(Transaction.TransactionType.AddReissue), CInt(Transaction.TransactionType.CashDisbursement), CInt(Transaction.TransactionType.CashDisbursementVoid), CInt(Transaction.TransactionType.CashDisbursementReissue), CInt(Transaction.TransactionType.PettyCashReceipt)}) & ")", ParamTestEnum.InList)
+                db.AddSelectParameter("CashDrawerID", Value1)
+                db.AddSelectParameter("MoneyCountID", 0)
+
             Case DBFindEnum.ChecksVoidsReissues
                 db.AddSelectParameter("TransactionType", "(" & CInt(Transaction.TransactionType.Check) & "," & CInt(Transaction.TransactionType.CheckVoid) & "," & CInt(Transaction.TransactionType.CheckReissue) & ")", ParamTestEnum.InList)
 

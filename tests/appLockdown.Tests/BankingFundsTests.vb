@@ -1,0 +1,125 @@
+Imports System.Reflection
+Imports Infragistics.Win.UltraWinGrid
+
+''' <summary>
+''' Banking and funds (issue 42): cash drawers counted on Banking › Cash Drawer and their counts
+''' deposited by Make Deposit, petty cash counted.
+''' </summary>
+<Collection("Program")>
+Public Class BankingFundsTests
+
+    Public Sub New(ByVal Program As ProgramFixture)
+    End Sub
+
+    ''' <summary>A cash drawer of the site's bank, as the administrator sets one up.</summary>
+    Private Shared Function NewDrawer(ByVal Name As String, ByVal PettyCash As Boolean) As CashDrawer
+        Dim Drawer As CashDrawer = New CashDrawerList().NewCashDrawer
+        Drawer.Name = Name
+        Drawer.BankAccountID = OpenSite.Bank.BankAccountID
+        Drawer.PettyCashDrawer = PettyCash
+        Drawer.IsActive = True
+        Drawer.DBNew()
+        Return Drawer
+    End Function
+
+    ''' <summary>
+    ''' Residents booked with cash at two stations: each drawer shows what it took as Expected and
+    ''' is counted; Make Deposit deposits both counts.
+    ''' </summary>
+    <Fact>
+    Public Sub TwoDrawersCountedAreDepositedByMakeDeposit()
+        Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 6)
+        Dim Station As CashDrawer = Globals.GlobalSettings.CashDrawer
+        Dim First As CashDrawer = NewDrawer("FRONT " & Tag, False)
+        Dim Second As CashDrawer = NewDrawer("BOOKING " & Tag, False)
+        Dim SavedCulture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Dim Window As ScreenEntries = Nothing
+        Try
+            Globals.GlobalSettings.CashDrawer = Second
+            OpenSite.OpenEntity("CDB" & Tag, FinancialEntity.EntityGroupEnum.Resident, 4000)
+            Globals.GlobalSettings.CashDrawer = First
+            OpenSite.OpenEntity("CDA" & Tag, FinancialEntity.EntityGroupEnum.Resident, 2500)
+            Window = New ScreenEntries
+            Dim Seen As New List(Of String)
+            Window.OnDialog = ReportScreenTests.Record(Seen)
+
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Cash Drawer"))
+            Dim Screen As ucCashDrawer = DirectCast(Window.TopScreen(), ucCashDrawer)
+            Dim Adds As New List(Of Long)
+            Dim Count = Sub(Expected As String)
+                            Assert.Equal(Expected, MainWindowTests.Find(Of Control)(Screen, "lblExpected").Text)
+                            Dim Grid As UltraGrid = MainWindowTests.Find(Of UltraGrid)(Screen, "gridTransactions")
+                            Adds.Add(CLng(Grid.Rows.Cast(Of UltraGridRow).Single.Cells("TransactionID").Value))
+                            MainWindowTests.Find(Of Control)(Screen, "txtCount").Text = Expected.TrimStart("$"c)
+                            Window.Watch(Sub() MainWindowTests.Find(Of Button)(Screen, "cmdCount").PerformClick())
+                            Assert.Equal("$0.00", MainWindowTests.Find(Of Control)(Screen, "lblExpected").Text)
+                        End Sub
+            Count("$25.00")
+            ' The second drawer chosen on the screen.
+            Dim Drawers As ComboBox = MainWindowTests.Find(Of ComboBox)(Screen, "cmbCashDrawer")
+            Drawers.SelectedIndex = Drawers.Items.Cast(Of Infragistics.Win.ValueListItem).ToList.FindIndex(Function(i) CLng(i.DataValue) = Second.CashDrawerID)
+            GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Drawers, {EventArgs.Empty})
+            Count("$40.00")
+            Assert.Empty(Seen)
+            Window.MainForm.DisplayStack.CloseScreen()
+
+            ' Make Deposit, anyone's drawers, all ticked: both counts deposited.
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Make Deposit"))
+            Dim Deposit As Control = Window.TopScreen()
+            Window.Watch(Sub()
+                             DirectCast(Deposit.GetType.GetField("_mnuAnyoneCashDrawer", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Deposit), MenuItem).PerformClick()
+                             MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraCheckEditor)(Deposit, "chkCheckAll").Checked = True
+                             MainWindowTests.Find(Of Button)(Deposit, "cmdSave").PerformClick()
+                         End Sub)
+            Assert.Empty(Seen)
+            For Each AddID As Long In Adds
+                Dim Found As New TransactionList
+                Found.DBFind(True, TransactionList.DBFindEnum.TransactionByID, AddID)
+                Found.DBFind(True, TransactionList.DBFindEnum.TransactionByID, Found(0).MoneyCountID)
+                Assert.Equal(Transaction.TransactionType.MoneyCount, Found(0).Type)
+                Assert.True(Found(0).IsCleared)
+                Assert.True(Found(0).DepositID > 0)
+            Next
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = SavedCulture
+            Globals.GlobalSettings.CashDrawer = Station
+            If Window IsNot Nothing Then Window.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Petty cash replenished with cash on Banking › Petty Cash, then counted on Petty Cash Count:
+    ''' the count is saved and takes the receipt.
+    ''' </summary>
+    <Fact>
+    Public Sub APettyCashCountIsSaved()
+        Dim Drawer As CashDrawer = NewDrawer("PETTY " & Guid.NewGuid.ToString("N").Substring(0, 6), True)
+        Dim SavedPetty As Long = Globals.GlobalSettings.UserOptions.PettyCashDrawerID
+        Globals.GlobalSettings.UserOptions.PettyCashDrawerID = Drawer.CashDrawerID
+        Dim Window As New ScreenEntries
+        Try
+            Dim Messages As New List(Of String)
+            ' The form's own amount and comment (Petty Cash's check has its own too).
+            Dim Own = Function(f As Form, Name As String) f.GetType.GetField("_" & Name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+            Dim Fill = Function(Comment As String) Sub(f As Form)
+                                                       DirectCast(Own(f, "nmAmount"), ucIntegerEdit).Value = 3000
+                                                       DirectCast(Own(f, "txtComment"), Control).Text = Comment
+                                                   End Sub
+            Window.OnDialog = ResidentBillingScreenTests.SaveDialog(Of frmPettyCash)(Fill("REPLENISH"), Messages)
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Petty Cash"))
+            Window.OnDialog = ResidentBillingScreenTests.SaveDialog(Of frmPettyCashCount)(Fill("COUNTED"), Messages)
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Petty Cash Count"))
+            Assert.Empty(Messages)
+            Dim Found As New TransactionList
+            Found.DBFind(True, TransactionList.DBFindEnum.PettyCashCounts, Drawer.CashDrawerID)
+            Assert.Equal(3000L, Found.Cast(Of Transaction).Single.ClrAmount)
+            Found.DBFind(True, TransactionList.DBFindEnum.ByMoneyCountID, Found(0).TransactionID)
+            Assert.Equal(Transaction.TransactionType.PettyCashReceipt, Found.Cast(Of Transaction).Single.Type)
+        Finally
+            Globals.GlobalSettings.UserOptions.PettyCashDrawerID = SavedPetty
+            Window.Close()
+        End Try
+    End Sub
+
+End Class
