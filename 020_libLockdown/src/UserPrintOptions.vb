@@ -73,7 +73,7 @@ Public Class UserPrintOptions
         End Set
     End Property
 
-    Property BillResidentReceiptCopies(FundEntityID As Integer, ReturnDefaultIfMissing As Boolean, Optional ByVal ControlName As String = "") As Integer
+    Property BillResidentReceiptCopies(FundEntityID As Long, Optional ReturnDefaultIfMissing As Boolean = False, Optional ByVal ControlName As String = "") As Integer
         Get
             If ControlName.Length > 0 Then GlobalSettings.UserOptions.ControlHash.Add(ControlName, "BillResRcptCop")
             Dim result As Integer = CInt(GlobalSettings.Registry.GetSettingDB("BillResRcptCop" & FundEntityID, "-1", GlobalSettings.Database))

@@ -160,6 +160,15 @@ Namespace Global.Infragistics.Win.UltraWinEditors
                 _items_Changed(Me, EventArgs.Empty)
             End Set
         End Property
+        ''' <summary>An index past the end of the list selects nothing: callers select index 0 of a list that may be empty (Edit Funds' sites) and then read SelectedIndex >= 0.</summary>
+        Public Shadows Property SelectedIndex As Integer
+            Get
+                Return MyBase.SelectedIndex
+            End Get
+            Set(value As Integer)
+                MyBase.SelectedIndex = If(value < MyBase.Items.Count, value, -1)
+            End Set
+        End Property
         Public Shadows Property SelectedItem As ValueListItem
             Get
                 Return TryCast(MyBase.SelectedItem, ValueListItem)

@@ -3,7 +3,7 @@ Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
 ''' Banking and funds (issue 42): cash drawers counted on Banking › Cash Drawer and their counts
-''' deposited by Make Deposit, petty cash counted.
+''' deposited by Make Deposit, petty cash counted, funds made on Edit Funds.
 ''' </summary>
 <Collection("Program")>
 Public Class BankingFundsTests
@@ -118,6 +118,69 @@ Public Class BankingFundsTests
             Assert.Equal(Transaction.TransactionType.PettyCashReceipt, Found.Cast(Of Transaction).Single.Type)
         Finally
             Globals.GlobalSettings.UserOptions.PettyCashDrawerID = SavedPetty
+            Window.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A fund group made on Funds › Edit Groups, two funds of it made on Edit Funds (New Fund, a
+    ''' name, the group, Save), and Sweep lists them under their group.
+    ''' </summary>
+    <Fact>
+    Public Sub TwoFundsMadeOnEditFundsWithAGroup()
+        Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 6)
+        Dim SavedSweep As Long = Globals.GlobalSettings.UserOptions.SweepEntityID
+        Globals.GlobalSettings.UserOptions.SweepEntityID = OpenSite.OpenEntity("SWEPT" & Tag, FinancialEntity.EntityGroupEnum.SiteFund, 0).EntityID
+        Dim Window As New ScreenEntries
+        Try
+            Dim Messages As New List(Of String)
+            Window.OnDialog = ReportScreenTests.Record(Messages)
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Edit Groups"))
+            Dim Editor As frmEditFundGroups = Application.OpenForms.OfType(Of frmEditFundGroups).Single()
+            MainWindowTests.Find(Of Button)(Editor, "cmdCreateGroup").PerformClick()
+            MainWindowTests.Find(Of Control)(Editor, "txtGroupName").Text = "GROUP " & Tag
+            Window.Watch(Sub() MainWindowTests.Find(Of Button)(Editor, "cmdSave").PerformClick())
+            Dim Group As FundGroup = FundGroup.GetFundGroupByName("GROUP " & Tag)
+
+            ' Edit Funds: each fund made with New Fund, named, put in the group and saved.
+            Dim Started As Boolean = False
+            Dim Finished As Boolean = False
+            Window.OnDialog = Function(f As Form)
+                                  If Not TypeOf f Is frmFundEdit Then Return ReportScreenTests.Record(Messages)(f)
+                                  If Not Started Then
+                                      Started = True
+                                      f.BeginInvoke(New Action(Sub()
+                                                                   Try
+                                                                       For Each Name As String In {"FUNDA" & Tag, "FUNDB" & Tag}
+                                                                           MainWindowTests.Find(Of Button)(f, "cmdCreateNewUser").PerformClick()
+                                                                           MainWindowTests.Find(Of Control)(f, "txtFundName").Text = Name
+                                                                           Dim Choice As ComboBox = MainWindowTests.Find(Of ComboBox)(f, "ddlFundGroup")
+                                                                           Choice.SelectedItem = Choice.Items.Cast(Of Infragistics.Win.ValueListItem).Single(Function(i) CInt(i.DataValue) = Group.FundGroupID)
+                                                                           MainWindowTests.Find(Of Button)(f, "cmdSave").PerformClick()
+                                                                       Next
+                                                                   Catch ex As Exception
+                                                                       Messages.Add(ex.Message)
+                                                                   End Try
+                                                                   Finished = True
+                                                               End Sub))
+                                  End If
+                                  Return Not Finished
+                              End Function
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Edit Funds"))
+            Assert.Empty(Messages)
+            Dim Made As List(Of FinancialEntity) = Globals.GlobalSettings.SiteFunds.Cast(Of FinancialEntity).Where(Function(e) e.Name.EndsWith(Tag) AndAlso e.Name.StartsWith("FUND")).ToList
+            Assert.Equal(2, Made.Count)
+            Assert.All(Made, Sub(e) Assert.Equal(Group.FundGroupID, e.FundGroupID))
+
+            ' Sweep lists the two under their group.
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Sweep"))
+            Dim Sweep As Control = Window.TopScreen()
+            Dim Groups As ComboBox = MainWindowTests.Find(Of ComboBox)(Sweep, "ddlFundGroup")
+            Groups.SelectedItem = Groups.Items.Cast(Of Infragistics.Win.ValueListItem).Single(Function(i) CInt(i.DataValue) = Group.FundGroupID)
+            Assert.Equal(Made.Select(Function(e) e.EntityID).OrderBy(Function(i) i), MainWindowTests.Find(Of UltraGrid)(Sweep, "gridFunds").Rows.Cast(Of UltraGridRow).Select(Function(r) CLng(r.Cells("EntityID").Value)).OrderBy(Function(i) i))
+            Assert.Empty(Messages)
+        Finally
+            Globals.GlobalSettings.UserOptions.SweepEntityID = SavedSweep
             Window.Close()
         End Try
     End Sub
