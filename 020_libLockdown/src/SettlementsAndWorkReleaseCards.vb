@@ -27,8 +27,14 @@ Partial Public Class FinancialEntity
                 .DatePosted = CreationDate
                 .IsPosted = True
                 If SettlementType = Transaction.SettlementTypeEnum.Check Then .CheckNumber = SettlementNumber
+                .PayableTo = PayTo
                 .DBNew(Nothing)
             End With
+            ' The account it goes to, which the history and the settlement report read from its detail.
+            Dim Detail As New TransactionDetail With {.TransactionID = Settlement.TransactionID, .TargetBankAccountID = ToBankAccountID}
+            Detail.DBNew()
+            ' A check settlement takes the From account's check number, as a written check does.
+            If SettlementType = Transaction.SettlementTypeEnum.Check Then GlobalSettings.UserOptions.SetLastCheckNumber(SettlementNumber, FromBankAccountID)
             Dim Total As Long = 0
             For Each Entity As FinancialEntity In EntitiesToPay
                 Dim Amounts As ArrayList = CType(Balances(Entity.EntityID), ArrayList)

@@ -185,4 +185,74 @@ Public Class BankingFundsTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Two settlements made on Banking › Settlement, each to the bank its resident now banks with,
+    ''' on the check numbers the screen offers: each takes the next number of the From account;
+    ''' Settlement History shows where each went, and its View shows the report from and to.
+    ''' </summary>
+    <Fact>
+    Public Sub TwoSettlementsTakeTheirOwnCheckNumbersAndTheReportShowsFromAndTo()
+        Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 6)
+        Dim SavedSweep As Long = Globals.GlobalSettings.UserOptions.SweepEntityID
+        Globals.GlobalSettings.UserOptions.SweepEntityID = OpenSite.OpenEntity("STF" & Tag, FinancialEntity.EntityGroupEnum.SiteFund, 0).EntityID
+        Dim Targets As New List(Of BankAccount)
+        For Each Name As String In {"FIRST", "SECOND"}
+            Dim Target As BankAccount = New BankAccountList().NewBankAccount
+            Target.AccountName = Name & " BANK " & Tag
+            Target.DBNew()
+            Dim Resident As FinancialEntity = OpenSite.OpenEntity("ST" & Name & Tag, FinancialEntity.EntityGroupEnum.Resident, 1500)
+            Resident.PrimaryBankAccountID = Target.BankAccountID
+            Resident.DBUpdate()
+            Targets.Add(Target)
+        Next
+        Globals.GlobalSettings.LoadBankAccounts()
+        Dim From As String = Globals.GlobalSettings.BankAccountsAll.Find(BankAccountList.FindEnum.ByID, OpenSite.Bank.BankAccountID).AccountName
+        Dim SavedCulture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Dim Window As New ScreenEntries
+        Try
+            Dim Seen As New List(Of String)
+            Window.OnDialog = ReportScreenTests.Record(Seen)
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Settlement"))
+            Dim Screen As ucSettlementCheck = DirectCast(Window.TopScreen(), ucSettlementCheck)
+            Dim Numbers As New List(Of Long)
+            For Each Target As BankAccount In Targets
+                Window.Watch(Sub()
+                                 For i As Integer = 1 To 10
+                                     Application.DoEvents()
+                                     Threading.Thread.Sleep(20)
+                                 Next
+                                 Dim ToBank As Infragistics.Win.UltraWinEditors.UltraComboEditor = MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(Screen, "cmbToBankAccount")
+                                 ToBank.SelectedIndex = Enumerable.Range(0, ToBank.Items.Count).First(Function(i) CType(ToBank.Items(i).DataValue, BankAccount).BankAccountID = Target.BankAccountID)
+                                 Screen.cmbToBankAccount_SelectionChanged(ToBank, EventArgs.Empty)
+                                 MainWindowTests.Find(Of CheckBox)(Screen, "chkSelectAll").Checked = True
+                                 Dim Check As ucCheck = MainWindowTests.Find(Of ucCheck)(Screen, "UcCheck1")
+                                 Check.PayTo = Target.AccountName
+                                 Check.Amount = 1500
+                                 Numbers.Add(Check.CheckNumber)
+                                 MainWindowTests.Find(Of Button)(Screen, "cmdSave").PerformClick()
+                             End Sub)
+            Next
+            Assert.Empty(Seen)
+            Assert.Equal(Numbers(0) + 1, Numbers(1))
+            Assert.Equal(CInt(Numbers(1)), OpenSite.Bank.LastCheckNumber)
+            Window.MainForm.DisplayStack.CloseScreen()
+
+            ' The history: each settlement to its bank; the first one's report from the drawer's bank to it.
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Settlement History"))
+            Dim History As Control = Window.TopScreen()
+            Dim Rows As List(Of UltraGridRow) = MainWindowTests.Find(Of UltraGrid)(History, "gridTransactions").Rows.Cast(Of UltraGridRow).Where(Function(r) Numbers.Contains(CLng(r.Cells("CheckNumber").Value))).OrderBy(Function(r) CLng(r.Cells("CheckNumber").Value)).ToList
+            Assert.Equal(Targets.Select(Function(t) "To: " & t.AccountName), Rows.Select(Function(r) r.Cells("SourceDestination").Text))
+            Rows(0).Selected = True
+            Window.Watch(Sub() MainWindowTests.Find(Of Button)(History, "cmdView").PerformClick())
+            Assert.Empty(Seen)
+            Dim Viewer As Control = Window.TopScreen()
+            Assert.Contains("From " & From & " to " & Targets(0).AccountName, String.Join(" ", MainWindowTests.Find(Of GrapeCity.ActiveReports.Viewer.Win.Viewer)(Viewer, "Viewer1").Document.Pages.Select(Function(Page) Page.GetText())))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = SavedCulture
+            Globals.GlobalSettings.UserOptions.SweepEntityID = SavedSweep
+            Window.Close()
+        End Try
+    End Sub
+
 End Class
