@@ -161,7 +161,7 @@ Partial Public Class TransactionList
                         Case BillPaymentsFindEnum.BillPayments
                             ' The whole IN list is passed as the field text with a placeholder
                             ' value of 0, so the IDs sit in the field, not in the value.
-                            db.AddSelectParameter(TempString.ToString, 0, SearchParameter.ParamTestEnum.LikeString)
+                            db.AddSelectParameter(TempString.ToString, 0, SearchParameter.ParamTestEnum.Passthrough)
                             db.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation) 'Only return bill payments
                             db.AddSelectParameter("TransactionType", Transaction.TransactionType.BillPayment, SearchParameter.ParamTestEnum.Equal, , False, 1)
                             db.AddSelectParameter("TransactionType", Transaction.TransactionType.BillPaymentReissue, SearchParameter.ParamTestEnum.Equal, , False, 1)
@@ -175,7 +175,7 @@ Partial Public Class TransactionList
                             ' The IN list is ORed with the DateCleared test, so a payment also
                             ' matches when it cleared on or after Value2 even if it does not point
                             ' at one of the given bills.
-                            db.AddSelectParameter(TempString.ToString, 0, SearchParameter.ParamTestEnum.LikeString, , False, 1)
+                            db.AddSelectParameter(TempString.ToString, 0, SearchParameter.ParamTestEnum.Passthrough, , False, 1)
                             db.AddSelectParameter("DateCleared", Value2, SearchParameter.ParamTestEnum.GreaterThanOrEqual, , False, 1)
                             db.AddSelectGroup(2, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
                             ' Value1 may match either the primary or the secondary entity.
@@ -203,7 +203,7 @@ Partial Public Class TransactionList
                 db.AddSelectParameter("DatePosted", EndDate, SearchParameter.ParamTestEnum.LessThanOrEqual)
                 Select Case Type
                     Case BillPaymentsFindEnum.BillPayments
-                        db.AddSelectParameter(TempString.ToString, 0, SearchParameter.ParamTestEnum.LikeString)
+                        db.AddSelectParameter(TempString.ToString, 0, SearchParameter.ParamTestEnum.Passthrough)
                         db.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation) 'Only return payments
                         db.AddSelectParameter("TransactionType", Transaction.TransactionType.BillPayment, SearchParameter.ParamTestEnum.Equal, , False, 1)
                         db.AddSelectParameter("TransactionType", Transaction.TransactionType.BillPaymentReissue, SearchParameter.ParamTestEnum.Equal, , False, 1)
@@ -214,7 +214,7 @@ Partial Public Class TransactionList
                         db.AddSelectParameter("Tag", 0, SearchParameter.ParamTestEnum.NotEqual)
                         db.AddSelectParameter("TransactionType", Transaction.TransactionType.BillPayment, SearchParameter.ParamTestEnum.Equal)
                         db.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
-                        db.AddSelectParameter(TempString.ToString, 0, SearchParameter.ParamTestEnum.LikeString, , False, 1)
+                        db.AddSelectParameter(TempString.ToString, 0, SearchParameter.ParamTestEnum.Passthrough, , False, 1)
                         db.AddSelectParameter("DateCleared", Value2, SearchParameter.ParamTestEnum.GreaterThanOrEqual, , False, 1)
                         db.AddSelectGroup(2, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
                         db.AddSelectParameter("PrimaryEntityID", Value1, SearchParameter.ParamTestEnum.Equal, , False, 2)
@@ -263,7 +263,7 @@ Partial Public Class TransactionList
                     TempString.Append(")")
                     Select Case Type
                         Case OrigTransFindEnum.Bills
-                            db.AddSelectParameter(TempString.ToString, 0, SearchParameter.ParamTestEnum.LikeString)
+                            db.AddSelectParameter(TempString.ToString, 0, SearchParameter.ParamTestEnum.Passthrough)
 							db.AddJoinParameter("Transactions.TransactionID", "TransactionDetails.TransactionID")
 							db.AddSelectParameter("IsVoided", 0, SearchParameter.ParamTestEnum.Equal)
                             db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bill, SearchParameter.ParamTestEnum.Equal)
@@ -275,7 +275,7 @@ Partial Public Class TransactionList
 							db.AddSelectGroup(2, 1, SearchParameterGroup.LogicalOperationEnum.AndOperation)
                             db.AddSelectParameter("ScheduledPaymentDate", Value1, SearchParameter.ParamTestEnum.GreaterThanOrEqual, , , 2)
                             db.AddSelectParameter("ScheduledPaymentDate", Value2, SearchParameter.ParamTestEnum.LessThanOrEqual, , , 2)
-                            db.AddSelectParameter(TempString.ToString, 0, SearchParameter.ParamTestEnum.LikeString, , False, 1)
+                            db.AddSelectParameter(TempString.ToString, 0, SearchParameter.ParamTestEnum.Passthrough, , False, 1)
                             db.AddSelectGroup(3, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
                             db.AddSelectParameter("PrimaryEntityID", Value3, SearchParameter.ParamTestEnum.Equal, , False, 3)
                             db.AddSelectParameter("SecEntityID", Value3, SearchParameter.ParamTestEnum.Equal, , False, 3)
@@ -294,7 +294,7 @@ Partial Public Class TransactionList
                 TempString.Append(")")
                 Select Case Type
                     Case OrigTransFindEnum.Bills
-                        db.AddSelectParameter(TempString.ToString, 0, SearchParameter.ParamTestEnum.LikeString)
+                        db.AddSelectParameter(TempString.ToString, 0, SearchParameter.ParamTestEnum.Passthrough)
                         db.AddJoinParameter("Transactions.TransactionID", "TransactionDetails.TransactionID")
                         db.AddSelectParameter("IsVoided", 0, SearchParameter.ParamTestEnum.Equal)
                         db.AddSelectParameter("TransactionType", Transaction.TransactionType.Bill, SearchParameter.ParamTestEnum.Equal)
@@ -303,7 +303,7 @@ Partial Public Class TransactionList
                         db.AddSelectGroup(2, 1, SearchParameterGroup.LogicalOperationEnum.AndOperation)
                         db.AddSelectParameter("ScheduledPaymentDate", Value1, SearchParameter.ParamTestEnum.GreaterThanOrEqual, , , 2)
                         db.AddSelectParameter("ScheduledPaymentDate", Value2, SearchParameter.ParamTestEnum.LessThanOrEqual, , , 2)
-                        db.AddSelectParameter(TempString.ToString, 0, SearchParameter.ParamTestEnum.LikeString, , False, 1)
+                        db.AddSelectParameter(TempString.ToString, 0, SearchParameter.ParamTestEnum.Passthrough, , False, 1)
                         db.AddSelectGroup(3, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
                         db.AddSelectParameter("PrimaryEntityID", Value3, SearchParameter.ParamTestEnum.Equal, , False, 3)
                         db.AddSelectParameter("SecEntityID", Value3, SearchParameter.ParamTestEnum.Equal, , False, 3)

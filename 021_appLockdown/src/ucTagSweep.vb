@@ -120,7 +120,7 @@ Public Class ucTagSweep
         trnBillPayTransactions.CopyInto(_Transactions.BaseDataset, "", DataViewRowState.CurrentRows)
 
         ' Only tags that appear in _Transactions are loaded, so the grid holds just those tags.
-        Tags.DBFind(TagList.DBFindEnum.ByTagID, _Transactions.BuildTagIDList)
+        Tags.DBFind(TagList.DBFindEnum.InList, _Transactions.BuildTagIDList)
 
         _Transactions.LoadDetailList()
         _TransDetails = _Transactions.Details

@@ -255,4 +255,70 @@ Public Class BankingFundsTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A tag made on Tags › Edit Tags, a resident billed to the General Fund with it on the resident
+    ''' screen's Billing, and Tag Remittance for the General Fund and the quarter holding the
+    ''' payment: the tag is listed with its balance, and Save writes its remittance check, which
+    ''' the payment then names.
+    ''' </summary>
+    <Fact>
+    Public Sub TaggedPaymentsAreRemitted()
+        Dim Tag As String = "TAG" & Guid.NewGuid.ToString("N").Substring(0, 6)
+        Dim General As FinancialEntity = Globals.GlobalSettings.SiteFunds.Cast(Of FinancialEntity).Single(Function(e) e.Name = "General Fund")
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("R" & Tag, FinancialEntity.EntityGroupEnum.Resident, 1000)
+        Dim Window As New ScreenEntries
+        Try
+            Dim Messages As New List(Of String)
+            Window.OnDialog = ResidentBillingScreenTests.SaveDialog(Of frmTagEdit)(Sub(f)
+                                                                                       MainWindowTests.Find(Of Button)(f, "cmdCreateNewTag").PerformClick()
+                                                                                       MainWindowTests.Find(Of Control)(f, "txtName").Text = Tag
+                                                                                       MainWindowTests.Find(Of Control)(f, "lblCheckPaidTo").Text = "COUNTY TREASURER"
+                                                                                       MainWindowTests.Find(Of Control)(f, "lblCheckMemo").Text = "FEES"
+                                                                                   End Sub, Messages)
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Edit Tags"))
+            Dim Tags As New TagList
+            Tags.DBFind(TagList.DBFindEnum.ByName, Tag)
+            Dim TagID As Integer = CInt(Tags(0).TagID)
+
+            ' $4.00 billed to the General Fund under the tag.
+            Dim Screen As ucInmate = ResidentBillingScreenTests.OpenResidentScreen(Window)
+            GetType(ucInmate).GetMethod("UcInmateFindDropdown1_InmateSelected", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Screen, {Resident, True})
+            Window.OnDialog = ResidentBillingScreenTests.SaveDialog(Of frmInmateBill)(Sub(f)
+                                                                                          Dim Bill As ucBill = MainWindowTests.Find(Of ucBill)(f, "UcBill1")
+                                                                                          GetType(ucBill).GetMethod("ucPayAccount_AccountSelected", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Bill, {General, True})
+                                                                                          Dim Choice As ComboBox = MainWindowTests.Find(Of ComboBox)(Bill, "cmbTag")
+                                                                                          Choice.SelectedItem = Choice.Items.Cast(Of Infragistics.Win.ValueListItem).Single(Function(i) i.DataValue IsNot Nothing AndAlso CInt(DirectCast(i.DataValue, libLockdown.Tag).TagID) = TagID)
+                                                                                          f.Amount = 400
+                                                                                          f.Comment = "Copies"
+                                                                                      End Sub, Messages)
+            Window.Watch(Sub() ScreenEntries.ClickItem(Screen, MainWindowTests.Find(Of Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar)(Screen, "UltraExplorerBar1"), "Billing"))
+            Window.MainForm.DisplayStack.CloseScreen()
+            Assert.Empty(Messages)
+
+            ' Tag Remittance: the General Fund, this quarter; the tag's $4.00 remitted.
+            Window.OnDialog = Function(f As Form) ResidentBillingScreenTests.AnswerYes(f, Messages)
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Tag Remittance"))
+            Dim Remit As Control = Window.TopScreen()
+            Window.Watch(Sub()
+                             Dim Funds As ComboBox = MainWindowTests.Find(Of ComboBox)(Remit, "cmbFunds")
+                             Funds.SelectedItem = Funds.Items.Cast(Of Infragistics.Win.ValueListItem).Single(Function(i) CLng(i.DataValue) = General.EntityID)
+                             MainWindowTests.Find(Of ComboBox)(Remit, "cmbQuarter").SelectedIndex = (Date.Today.Month - 1) \ 3
+                         End Sub)
+            Dim Row As UltraGridRow = MainWindowTests.Find(Of UltraGrid)(Remit, "gridTags").Rows.Cast(Of UltraGridRow).Single(Function(r) CInt(r.Cells("TagID").Value) = TagID)
+            Assert.Equal(4D, CDec(Row.Cells("Balance").Value))
+            Window.Watch(Sub() MainWindowTests.Find(Of Button)(Remit, "cmdSave").PerformClick())
+            Assert.Equal(Nothing, Window.TopScreen())
+
+            Dim Paid As New TransactionList
+            Paid.DBFind(True, TransactionList.DBFindEnum.LoadActiveValidTransactionsForSite, General.EntityID, Date.Today, Date.Today.AddDays(1))
+            Dim Details As New TransactionDetailList
+            Details.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, Paid.Cast(Of Transaction).Single(Function(t) t.Tag = TagID AndAlso t.Type = Transaction.TransactionType.BillPayment).TransactionID)
+            Paid.DBFind(True, TransactionList.DBFindEnum.TransactionByID, Details(0).RemittanceTransID)
+            Assert.Equal(Transaction.TransactionType.Check, Paid(0).Type)
+            Assert.Equal(400L, Paid(0).WriteAmount)
+        Finally
+            Window.Close()
+        End Try
+    End Sub
+
 End Class
