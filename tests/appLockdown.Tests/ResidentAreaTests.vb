@@ -287,9 +287,10 @@ Public Class ResidentAreaTests
                                                                                               End Sub, Seen)
             Window.Watch(Sub() MainWindowTests.Find(Of Button)(Screen, "cmdNewJobAssignment").PerformClick())
             Assert.Empty(Seen)
-            Dim Row As UltraGridRow = Assert.Single(MainWindowTests.Find(Of UltraGrid)(Screen, "gridJobs").Rows.Cast(Of UltraGridRow))
+            ' The screen opens on the facility's active assignments (the first commit's
+            ' ActiveMyFacility find), other tests' among them: the worker's is his new one.
+            Dim Row As UltraGridRow = Assert.Single(MainWindowTests.Find(Of UltraGrid)(Screen, "gridJobs").Rows.Cast(Of UltraGridRow).Where(Function(r) CLng(r.Cells("EntityID").Value) = Worker.EntityID))
             Assert.Equal(Job.Name, CStr(Row.Cells("JobName").Value))
-            Assert.Equal(Worker.EntityID, CLng(Row.Cells("EntityID").Value))
             Assert.Equal(Today, CDate(Row.Cells("DateAssigned").Value).Date)
         Finally
             Window.Close()
