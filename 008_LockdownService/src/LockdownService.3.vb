@@ -111,7 +111,7 @@ Partial Public Class LockdownService
             ' skips that user only.
             For Each _User In _Users 'This assumes that all the users are authenticated against one central location and that there are multi-database tables.
 
-                If initializer.LoginUser(site, _User, "<internal-db-user-password>") = True Then
+                If initializer.LoginUser(site, _User, "<service-user-password>") = True Then
                     With GlobalSettings.CurrentUser
                         .IsServiceUser = True
                     End With
@@ -189,7 +189,7 @@ Partial Public Class LockdownService
             ' loop is on, or the last user once the loop ends.
             For Each _User In _Users 'This assumes that all the users are authenticated against one central location and that there are multi-database tables.
 
-                If initializer.LoginUser(site, _User, "<internal-db-user-password>") = True Then
+                If initializer.LoginUser(site, _User, "<service-user-password>") = True Then
                     With GlobalSettings.CurrentUser
                         .IsServiceUser = True
                     End With
