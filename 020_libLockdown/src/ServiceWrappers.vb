@@ -183,6 +183,7 @@ Public Class ServiceWrappers
       Dim EndpointAddress As New EndpointAddress(Endpoint)
       SetBinding(WSHttpBinding)
       Dim Client As New LockdownTransfer.LockdownTransferClient(WSHttpBinding, EndpointAddress)
+      OpenKeepingTransaction(Client)
       Return New LockdownTransferWrapper(Client, Token)
     End If
   End Function
@@ -195,10 +196,23 @@ Public Class ServiceWrappers
       Dim EndpointAddress As New EndpointAddress(Endpoint)
       SetBinding(WSHttpBinding)
       Dim Client As New LockdownTransfer.LockdownTransferClient(WSHttpBinding, EndpointAddress)
+      OpenKeepingTransaction(Client)
       ' This overload differs only in also passing EmailCode to the wrapper.
       Return New LockdownTransferWrapper(Client, Token, EmailCode)
     End If
   End Function
+
+  ''' <summary>
+  ''' Opens the client with the thread's ambient transaction kept: Mono's WCF opens a transaction
+  ''' scope with a WSHttpBinding client's channel factory and never ends it, and a database
+  ''' connection opened later on the thread (a service's timer thread) would join that transaction,
+  ''' which nothing commits.
+  ''' </summary>
+  Private Shared Sub OpenKeepingTransaction(ByVal Client As ICommunicationObject)
+    Dim Ambient As System.Transactions.Transaction = System.Transactions.Transaction.Current
+    Client.Open()
+    System.Transactions.Transaction.Current = Ambient
+  End Sub
 
   ''' <summary>
   ''' Shared WSHttpBinding setup for the LockdownTransfer and tokenized debit card clients. A change

@@ -12,7 +12,11 @@
 ' before it. A site is known by its email code: the warehouse names a customer site by it (the
 ' customer's WebPack email code) and a site sends its own files under it; a site that asks for
 ' what its warehouse sent it is answered for the email code that signs its call (the request
-' names it by its LOFTS code). Credentials are not checked.
+' names it by its LOFTS code). Credentials are not checked, but a file is taken only from a site
+' the maker has registered for file transfer, and only a test's own call (Register) registers one:
+' the program takes a completed file transfer as contact with the maker and skips its licence check
+' for 30 days after it (008 sets the site's LastTransferDate, which modStartup reads), and no
+' stand-in may pass that check.
 
 Imports System.Net
 Imports System.Net.Security
@@ -51,6 +55,8 @@ Public Class LockdownTransferServer
     Private ReadOnly _Uploads As New Dictionary(Of String, MemoryStream)
     ''' <summary>Backups by site email code: the files a site sends off site.</summary>
     Private ReadOnly _Backups As New Dictionary(Of String, List(Of HeldFile))
+    ''' <summary>The email codes of the sites registered for file transfer.</summary>
+    Private ReadOnly _Registered As New HashSet(Of String)
     Public ReadOnly Notifications As New List(Of String)
     Public ReadOnly Url As String
 
@@ -73,6 +79,13 @@ Public Class LockdownTransferServer
                 Upgrade.RemoveAll(Function(h) h.Name = Path.GetFileName(f))
                 Upgrade.Add(New HeldFile With {.Name = Path.GetFileName(f), .Content = File.ReadAllBytes(f), .Received = File.GetLastWriteTime(f)})
             Next
+        End SyncLock
+    End Sub
+
+    ''' <summary>Registers sites (by their email codes) for file transfer: a test's own call only.</summary>
+    Public Sub Register(ByVal ParamArray EmailCodes() As String)
+        SyncLock Me
+            _Registered.UnionWith(EmailCodes)
         End SyncLock
     End Sub
 
@@ -273,6 +286,7 @@ Public Class LockdownTransferServer
                 Return {StreamElement(Types + "Content", If(f Is Nothing, {}, f.Content.Skip(Offset).Take(ChunkSize).ToArray)), New XElement(Types + "FileName", FileName),
                         New XElement(Types + "Message", If(f Is Nothing, "File not found: " & FileName, "")), New XElement(Types + "Success", f IsNot Nothing)}
             Case "UploadFileTranserFile"
+                If Not _Registered.Contains(EmailCode) Then Return Authenticated("The site " & EmailCode & " is not registered for file transfer.")
                 Return Authenticated(Upload(Field(Call1, "transferGuid"), CInt(Field(Call1, "offset")), StreamBytes(Call1.Element(Service + "mStream")), Folder(Warehouse, Site, DestFolder), FileName))
             Case "UploadLockdownBackup"
                 Return Backup(EmailCode, Call1)

@@ -1,0 +1,101 @@
+Imports System.IO.Compression
+
+''' <summary>
+''' The service's work with the maker's transfer server (the stand-in stubs/LockdownTransferService,
+''' reached through the site's LockdownTransferEndpoint): its offsite backups and the files it sends.
+''' </summary>
+Partial Public Class LockdownServiceTests
+
+    Private Const Token As String = "00112233445566778899aabbccddeeff00112233445566778899aabbccddeeff"
+
+    ''' <summary>The stand-in on https, with the certificate its script makes and has Mono trust.</summary>
+    Private Shared Function TransferServer() As LockdownTransferService.LockdownTransferServer
+        Dim Folder As String = Path.GetDirectoryName(GetType(LockdownServiceTests).Assembly.Location)
+        Using Trust As Process = Process.Start(New ProcessStartInfo("bash", """" & Path.Combine(Folder, "trust-certificate.sh") & """ """ & Folder & """") With {.UseShellExecute = False})
+            Trust.WaitForExit()
+            Assert.Equal(0, Trust.ExitCode)
+        End Using
+        Return New LockdownTransferService.LockdownTransferServer(0, Path.Combine(Folder, "tokenized.pfx"))
+    End Function
+
+    ''' <summary>Waits, at most 150 s, for the service's timers to do the work.</summary>
+    Private Shared Function WaitFor(ByVal Done As Func(Of Boolean)) As Boolean
+        Dim Until As Date = Date.Now.AddSeconds(150)
+        Do Until Done() OrElse Date.Now > Until
+            Threading.Thread.Sleep(2000)
+        Loop
+        Return Done()
+    End Function
+
+    ''' <summary>
+    ''' The service's offsite backup (its own timer, logged in as the service's users): with offsite
+    ''' backups on and a full backup due today, the site database is backed up, zipped and sent off
+    ''' site to the transfer server, which holds the whole zip; the backup is marked uploaded and the
+    ''' next full backup is set a week on.
+    ''' </summary>
+    <Fact>
+    Public Sub TheOffsiteBackupTimerSendsADueFullBackupToTheTransferServer()
+        _Fixture.LogIn()
+        Using Server As LockdownTransferService.LockdownTransferServer = TransferServer()
+            With Globals.GlobalSettings.UserOptions
+                .EmailSiteCode = 4908
+                .LockdownTransferEndpoint = Server.Url
+                .LockdownTransferAccessToken = Token
+                .FullBackupFrequency = 7
+                .NextFullBackup = Date.Today
+                .EnableOffsiteBackups = True
+            End With
+            Globals.GlobalSettings.SiteOptions.DBOffsiteBackupPath = Path.Combine(_Fixture.SharedFolder, "Offsite") & Path.DirectorySeparatorChar
+            Try
+                Dim Sent As Func(Of LockdownTransferService.LockdownTransferServer.HeldFile) = Function() Server.Backups("4908").FirstOrDefault(Function(b) b.Complete)
+                Assert.True(WaitFor(Function() Sent() IsNot Nothing))
+                Assert.Equal("Full", Sent().Type)
+                Using Zip As New ZipArchive(New MemoryStream(Sent().Content))
+                    Assert.EndsWith("_Full.bak", Zip.Entries.Single().Name)
+                End Using
+                Dim Uploaded As New AutoOffsiteBackupList
+                Uploaded.DBFind(True, AutoOffsiteBackupList.DBFindEnum.ByBackupStatus, AutoOffsiteBackup.BackupStatuses.Completed)
+                Assert.Equal(Path.GetFileNameWithoutExtension(Sent().Name) & ".bak", Uploaded.Cast(Of AutoOffsiteBackup).Single().FileName)
+                _Fixture.LogIn()
+                Assert.Equal(Date.Today.AddDays(7), Globals.GlobalSettings.UserOptions.NextFullBackup.Date)
+            Finally
+                Globals.GlobalSettings.UserOptions.EnableOffsiteBackups = False
+            End Try
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A file the site queues for its warehouse (an order, FileTransfer.SendFile) is sent by the
+    ''' service's ten-second work with web service file transfer, under the site's email code, and
+    ''' the transfer is marked complete.
+    ''' </summary>
+    <Fact>
+    Public Sub TheServiceSendsAQueuedFileToTheWarehouseThroughTheTransferServer()
+        _Fixture.LogIn()
+        Using Server As LockdownTransferService.LockdownTransferServer = TransferServer()
+            Server.Register("4951")
+            With Globals.GlobalSettings.UserOptions
+                .EmailSiteCode = 4951
+                .LockdownTransferEndpoint = Server.Url
+                .LockdownTransferAccessToken = Token
+                .WebserviceFileTransferEnabled = True
+                .WarehouseCode = "WH49"
+                .FileTransferEnabled = True
+            End With
+            Try
+                File.WriteAllText(Path.Combine(_Fixture.SharedFolder, "POrder51.txt"), "1001,12,2.50")
+                ' The program's exports name their files in the shared folder with a backslash.
+                FileTransfer.SendFile(_Fixture.SharedFolder & "\POrder51.txt", "WH49", True, "4951")
+                Dim Transfers As New FileTransferList
+                Assert.True(WaitFor(Function()
+                                        Transfers.DBFind(True, FileTransferList.DBFindEnum.All, 0)
+                                        Return Transfers.Cast(Of FileTransfer).Last().Type = FileTransfer.FileTransferType.Complete
+                                    End Function))
+                Assert.Equal("1001,12,2.50", Text.Encoding.ASCII.GetString(Server.Files("WH49", "4951", "FromSite").Single().Content))
+            Finally
+                Globals.GlobalSettings.UserOptions.FileTransferEnabled = False
+            End Try
+        End Using
+    End Sub
+
+End Class
