@@ -17,6 +17,8 @@ Public Class clPatch
     Private _XmlReader As XmlTextReader
 
     Private _path As String
+    ' The maker's update server; the option LockdownUpgradeServer, which no screen sets, names another.
+    Private ReadOnly _server As String = GlobalSettings.Registry.GetSettingDB("LockdownUpgradeServer", "ftp.updates.example", GlobalSettings.Database)
 
     'Define events
     Public Event FtpEvent(ByVal sender As Object, ByVal e As Integer)
@@ -30,7 +32,7 @@ Public Class clPatch
         _path = path
 
         _ftp = New FtpClient
-        _ftp.Connect("ftp.updates.example")
+        _ftp.Connect(_server)
         _ftp.Login("FTP_USER", "FTP_PASSWORD")
         _ftp.ChangeCurrentFolder("/updates/lockdown/")
         _ftp.ReceiveFile("version.xml", _path & "\version.xml")
@@ -104,7 +106,7 @@ Public Class clPatch
             'Download the zip file
             _AsyncFtp = New AsyncFtpClient()
             AddHandler _AsyncFtp.FileTransferStatus, AddressOf FtpEventHandle
-            _AsyncFtp.Connect("ftp.updates.example")
+            _AsyncFtp.Connect(_server)
             _AsyncFtp.Login("FTP_USER", "FTP_PASSWORD")
             _AsyncFtp.ChangeCurrentFolder("/updates/lockdown/")
             _AsyncFtp.ReceiveFile(fileName, _path & "\" & fileName)

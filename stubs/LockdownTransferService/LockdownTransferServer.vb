@@ -82,6 +82,13 @@ Public Class LockdownTransferServer
         End SyncLock
     End Sub
 
+    ''' <summary>The files of the published upgrade.</summary>
+    Public Function Upgrade() As HeldFile()
+        SyncLock Me
+            Return Folder("", "", "Upgrade").ToArray
+        End SyncLock
+    End Function
+
     ''' <summary>Registers sites (by their email codes) for file transfer: a test's own call only.</summary>
     Public Sub Register(ByVal ParamArray EmailCodes() As String)
         SyncLock Me

@@ -121,4 +121,40 @@ Public Class InternetTransferTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Check For Upgrade fetches the upgrade the maker publishes (version.xml and the zip of its
+    ''' version) from the update server (the stand-in's, named by the option LockdownUpgradeServer):
+    ''' a version newer than the program's is downloaded and unpacked into the server shared
+    ''' folder's upgrade folder.
+    ''' </summary>
+    <Fact>
+    Public Sub CheckForUpgradeUnpacksTheNewerUpgradeTheMakerPublishes()
+        Dim Published As String = Path.Combine(Path.GetTempPath(), "upgrade49")
+        Directory.CreateDirectory(Published)
+        File.WriteAllText(Path.Combine(Published, "version.xml"), "<upgrade><version>99.0.0</version><size>300</size></upgrade>")
+        Using Zip As New Compression.ZipArchive(File.Create(Path.Combine(Published, "LockdownV99.0.0.zip")), Compression.ZipArchiveMode.Create)
+            Using Entry As New StreamWriter(Zip.CreateEntry("Lockdown.txt").Open())
+                Entry.Write("version 99")
+            End Using
+        End Using
+        Dim Unpacked As String = Path.Combine(Globals.GlobalSettings.StationConfig.ServerSharedFolder, "upgrade", "Lockdown.txt")
+        Using Transfer As LockdownTransferService.LockdownTransferServer = Server(), Ftp As New LockdownTransferService.UpgradeFtpServer(0, AddressOf Transfer.Upgrade)
+            Transfer.Publish(Directory.GetFiles(Published))
+            Globals.GlobalSettings.Registry.SaveSettingDB("LockdownUpgradeServer", Ftp.Address, clDatabase.Registry.Priority.Site, Globals.GlobalSettings.Database, False, "")
+            Dim Window As New ScreenEntries
+            Try
+                Assert.Equal("", Window.Click("M", "Check For Upgrade"))
+                Assert.True(WaitFor(Function() File.Exists(Unpacked)))
+                Assert.Equal("version 99", File.ReadAllText(Unpacked))
+            Finally
+                For Each Progress As Form In Application.OpenForms.OfType(Of frmUpgradeDownload).ToArray
+                    Progress.Close()
+                    Progress.Dispose()
+                Next
+                Window.Close()
+                Directory.Delete(Published, True)
+            End Try
+        End Using
+    End Sub
+
 End Class
