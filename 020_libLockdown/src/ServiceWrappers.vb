@@ -183,6 +183,7 @@ Public Class ServiceWrappers
       Dim EndpointAddress As New EndpointAddress(Endpoint)
       SetBinding(WSHttpBinding)
       Dim Client As New LockdownTransfer.LockdownTransferClient(WSHttpBinding, EndpointAddress)
+      OpenKeepingTransaction(Client)
       Return New LockdownTransferWrapper(Client, Token)
     End If
   End Function
@@ -195,10 +196,23 @@ Public Class ServiceWrappers
       Dim EndpointAddress As New EndpointAddress(Endpoint)
       SetBinding(WSHttpBinding)
       Dim Client As New LockdownTransfer.LockdownTransferClient(WSHttpBinding, EndpointAddress)
+      OpenKeepingTransaction(Client)
       ' This overload differs only in also passing EmailCode to the wrapper.
       Return New LockdownTransferWrapper(Client, Token, EmailCode)
     End If
   End Function
+
+  ''' <summary>
+  ''' Opens the client with the thread's ambient transaction kept: Mono's WCF opens a transaction
+  ''' scope with a WSHttpBinding client's channel factory and never ends it, and a database
+  ''' connection opened later on the thread (the program's after a card call, a service's timer
+  ''' thread) would join that transaction, which nothing commits.
+  ''' </summary>
+  Private Shared Sub OpenKeepingTransaction(ByVal Client As ICommunicationObject)
+    Dim Ambient As System.Transactions.Transaction = System.Transactions.Transaction.Current
+    Client.Open()
+    System.Transactions.Transaction.Current = Ambient
+  End Sub
 
   ''' <summary>
   ''' Shared WSHttpBinding setup for the LockdownTransfer and tokenized debit card clients. A change
@@ -253,12 +267,7 @@ Public Class ServiceWrappers
       ' No wrapper is used here. The caller gets the WCF client itself and so must close it, or
       ' abort it after a fault.
       Dim Client As New TokenizedDebitCardsService.TokenizedDebitCardsClient(WSHttpBinding, EndpointAddress)
-      ' Mono's WSHttpBinding opens a transaction scope on the thread when its channel factory opens
-      ' and never ends it: the client is opened here and the thread keeps the transaction it had, so
-      ' the database connections opened after a card call don't ask to join that transaction.
-      Dim Ambient As System.Transactions.Transaction = System.Transactions.Transaction.Current
-      Client.Open()
-      System.Transactions.Transaction.Current = Ambient
+      OpenKeepingTransaction(Client)
       Return Client
     End If
   End Function
