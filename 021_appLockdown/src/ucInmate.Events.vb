@@ -91,11 +91,18 @@ Partial Public Class ucInmate
 
 #Region "Grids"
 
-    ''' <summary>Voided transactions show in red on the account's lists.</summary>
+    ''' <summary>
+    ''' Voided transactions show in red on the account's lists. Owe is what is left to pay: of a
+    ''' bill what is not yet collected, of a bond its principal and fees (GetBondOwedAmount).
+    ''' </summary>
     Private Sub TransactionGrid_InitializeRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs) Handles gridBonds.InitializeRow, gridDebt.InitializeRow, gridHolds.InitializeRow
         If e.Row.Band.Columns.Exists("IsVoided") AndAlso CBool(e.Row.Cells("IsVoided").Value) Then
             e.Row.CellAppearance.ForeColor = Color.Red
         End If
+        If Not e.Row.Band.Columns.Exists("Owe") Then Exit Sub
+        Dim Owed As Long = CLng(e.Row.Cells("WriteAmount").Value) - CLng(e.Row.Cells("ClrAmount").Value)
+        If sender Is gridBonds Then Owed = CType(gridBonds.DataSource, TransactionList).Find(CLng(e.Row.Cells("TransactionID").Value)).GetBondOwedAmount
+        e.Row.Cells("Owe").Value = MoneyFormat(Owed)
     End Sub
 
     ''' <summary>Inactive recurring payments show in gray.</summary>

@@ -1191,11 +1191,10 @@ Namespace Global.Infragistics.Win.UltraWinGrid
                 Return _grid.DisplayLayout.Bands(0)
             End Get
         End Property
-        ''' <summary>Re-reads the bound list, or raises InitializeRow again for every row.</summary>
+        ''' <summary>Re-reads the bound list (ReloadData), and raises InitializeRow again for every row (both, as a row's Refresh does).</summary>
         Public Sub Refresh(action As RefreshRow)
-            If action = RefreshRow.ReloadData Then
-                _grid.ReloadData()
-            ElseIf action = RefreshRow.FireInitializeRow Then
+            If action = RefreshRow.ReloadData Then _grid.ReloadData()
+            If action = RefreshRow.ReloadData OrElse action = RefreshRow.FireInitializeRow Then
                 For i As Integer = 0 To Count - 1
                     _grid.FireInitializeRow(Item(i), True)
                 Next

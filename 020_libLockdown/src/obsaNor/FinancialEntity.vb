@@ -313,14 +313,14 @@ Namespace Global.libLockdown
 					Select Case Type
 
 						Case ResidentGroupReleaseType.CheckDisburse
-							Resident.ReleaseResidentOrig(libLockdown.FinancialEntity.ResidentReleaseType.CheckDisburse, "", "", 0, 0, False,
+							Resident.ReleaseResidentOrig(libLockdown.FinancialEntity.ResidentReleaseType.GroupReleaseCheck, "", "", 0, 0, False,
 							ItemCount, SavingsItemCount, False, DateWritten, DatePosted, "", 0, 0, Nothing, ReleaseAmount, SavingsReleaseAmount, CollectionFund,
 							MainTransaction.TransactionID, 0, "", "", CreateTransactionDetail, Address, City, State, ZipCode, VendorID, StateID, SocialSecurityNumber, InstitutionName, "", "", ReleaseText, False, False, IgnoreDebt, False, Nothing, Nothing, ReleaseText2, False, False)
 							ResidentCount += ReleaseAmount
 							SavingsCashAmount += SavingsReleaseAmount
 						Case ResidentGroupReleaseType.CashDisburse
 
-							Resident.ReleaseResidentOrig(libLockdown.FinancialEntity.ResidentReleaseType.CashDisburse, "", "", 0, 0, False,
+							Resident.ReleaseResidentOrig(libLockdown.FinancialEntity.ResidentReleaseType.GroupReleaseCash, "", "", 0, 0, False,
 							SavingsItemCount, ItemCount, False, DateWritten, DatePosted, "", 0, 0, Nothing, ReleaseAmount, SavingsReleaseAmount, CollectionFund, MainTransaction.TransactionID, 0, "", "", CreateTransactionDetail, Address, City, State, ZipCode, VendorID, StateID, SocialSecurityNumber, InstitutionName, "", "", ReleaseText, False, False, IgnoreDebt, False, Nothing, Nothing, ReleaseText2, False, False)
 							ResidentCount += ReleaseAmount
 							SavingsCashAmount += SavingsReleaseAmount
@@ -333,7 +333,7 @@ Namespace Global.libLockdown
 						' NoDisburse releases each resident but adds nothing to the totals, so no
 						' group payment follows.
 						Case ResidentGroupReleaseType.NoDisburse
-							Resident.ReleaseResidentOrig(libLockdown.FinancialEntity.ResidentReleaseType.NoDisburse, "", "", 0, 0, False,
+							Resident.ReleaseResidentOrig(libLockdown.FinancialEntity.ResidentReleaseType.GroupReleaseNoDisburse, "", "", 0, 0, False,
 							 SavingsItemCount, ItemCount, False, DateWritten, DatePosted, "", 0, 0, Nothing, ReleaseAmount, SavingsReleaseAmount, CollectionFund,
 							MainTransaction.TransactionID, 0, "", "", CreateTransactionDetail, Address, City, State, ZipCode, VendorID, StateID, SocialSecurityNumber, InstitutionName, "", "", ReleaseText, False, False, IgnoreDebt, False, Nothing, Nothing, ReleaseText2, False, False)
 						Case Else

@@ -1,0 +1,108 @@
+Imports System.Reflection
+Imports Infragistics.Win.UltraWinExplorerBar
+Imports Infragistics.Win.UltraWinGrid
+
+''' <summary>
+''' Jobs run to their result through the screens: a bond paid from the resident screen's Bonds
+''' tab, a group of residents released by one check to a payee.
+''' </summary>
+<Collection("Program")>
+Public Class JobResultTests
+
+    Public Sub New(ByVal Program As ProgramFixture)
+    End Sub
+
+    Private Shared Sub Handler(ByVal Owner As Object, ByVal Name As String, Optional ByVal Args As Object() = Nothing)
+        Try
+            Owner.GetType.GetMethod(Name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Owner, If(Args, {Owner, EventArgs.Empty}))
+        Catch ex As TargetInvocationException
+            Throw ex.InnerException
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub BondPaymentOnTheBondsTabPaysWhatTheBondOwes()
+        Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+        Dim Agency As New FinancialEntity
+        Agency.Name = "AGENCY " & Tag
+        Agency.EntityGroup = FinancialEntity.EntityGroupEnum.SiteFund
+        Agency.IsBondFund = True
+        Agency.IsActive = True
+        Agency.OpenEntity(Globals.GlobalSettings.Database, 0, Nothing, "", False, Now, Now, "", 0, 0, False)
+        Globals.GlobalSettings.LoadPrimaryResidentRestrictions()
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("BPY" & Tag, FinancialEntity.EntityGroupEnum.Resident, 0)
+        Dim BondID As Long = Resident.CreateBond(Nothing, Agency, 30000, Transaction.BondTypes.Cash, "", "C-" & Tag, "", "", "", "",
+                                                  False, False, False, "", #1/1/1900#, "", 0, Now, Now, "", 0, 0, False, #1/1/1900#)
+        ' The Bonds tab shows with the bond options; its total reads money in English (US).
+        Dim Saved As Boolean = Globals.GlobalSettings.UserOptions.BondOptionsEnabled
+        Dim Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Globals.GlobalSettings.UserOptions.BondOptionsEnabled = True
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Try
+            Dim Screen As ucInmate = ResidentBillingScreenTests.OpenResidentScreen(Window)
+            Handler(Screen, "UcInmateFindDropdown1_InmateSelected", {Resident, True})
+            Dim Tabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = MainWindowTests.Find(Of Infragistics.Win.UltraWinTabControl.UltraTabControl)(Screen, "UltraTabControl1")
+            Tabs.SelectedTab = Tabs.Tabs("Bonds")
+            Dim Grid As UltraGrid = MainWindowTests.Find(Of UltraGrid)(Screen, "gridBonds")
+            Grid.Rows.Cast(Of UltraGridRow).Single(Function(r) CLng(r.Cells("TransactionID").Value) = BondID).Selected = True
+            ' Bond Payment takes the $300.00 the bond owes in cash.
+            Window.OnDialog = ResidentBillingScreenTests.SaveDialog(Of frmAdd)(Sub(f)
+                                                                                   Dim Entry As ucAdd = MainWindowTests.Find(Of ucAdd)(f, "UcAdd1")
+                                                                                   Entry.Amount = 30000
+                                                                                   Entry.Comment = "Bond payment"
+                                                                               End Sub, Seen)
+            Window.Watch(Sub() ScreenEntries.ClickItem(Screen, MainWindowTests.Find(Of UltraExplorerBar)(Screen, "UltraExplorerBar1"), "Bond Payment"))
+        Finally
+            Window.Close()
+            Threading.Thread.CurrentThread.CurrentCulture = Culture
+            Globals.GlobalSettings.UserOptions.BondOptionsEnabled = Saved
+        End Try
+        Dim Bonds As New TransactionList
+        Bonds.DBFind(True, TransactionList.DBFindEnum.TransactionByID, BondID)
+        Assert.True(30000L = CLng(Bonds.Item(0).ClrAmount), String.Join(vbLf, Seen))
+    End Sub
+
+    <Fact>
+    Public Sub ReleaseGroupByCheckPaysThePayeeOneCheckAndClosesTheResidents()
+        Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+        Dim Fund As FinancialEntity = OpenSite.OpenEntity("GRP" & Tag, FinancialEntity.EntityGroupEnum.SiteFund, 0)
+        Dim First As FinancialEntity = OpenSite.OpenEntity("RGA" & Tag, FinancialEntity.EntityGroupEnum.Resident, 1500)
+        Dim Second As FinancialEntity = OpenSite.OpenEntity("RGB" & Tag, FinancialEntity.EntityGroupEnum.Resident, 2500)
+        Dim Saved As Long = Globals.GlobalSettings.UserOptions.ReleaseGroupFundEntityID
+        Globals.GlobalSettings.UserOptions.ReleaseGroupFundEntityID = Fund.EntityID
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Window.OnDialog = ReportScreenTests.Record(Seen)
+        Try
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Release Group"))
+            Dim Screen As ucReleaseGroup2 = DirectCast(Window.TopScreen(), ucReleaseGroup2)
+            For Each Resident As FinancialEntity In {First, Second}
+                Handler(Screen, "UcAccountFind1_AccountSelected", {Resident, True})
+            Next
+            Dim Check As ucCheck = MainWindowTests.Find(Of ucCheck)(Screen, "UcCheck1")
+            Check.PayTo = "County Court " & Tag
+            Check.CheckNumber = New Random().Next(100000, 900000)
+            Check.Amount = 4000
+            Check.PrintCheck = False
+            Window.Watch(Sub() Handler(Screen, "cmdRelease_Click"))
+            Assert.Contains("MessageBoxForm [Residents successfully released]", Seen)
+        Finally
+            Window.Close()
+            Globals.GlobalSettings.UserOptions.ReleaseGroupFundEntityID = Saved
+        End Try
+        ' Both residents are closed at nothing; the fund wrote the payee one check of $40.00.
+        For Each Resident As FinancialEntity In {First, Second}
+            Dim Found As New FinancialEntityList
+            Found.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Resident.EntityID)
+            Assert.False(Found.Item(0).IsActive)
+            Assert.Equal(0L, CLng(Found.Item(0).GetPrimaryAccountBalance(OpenSite.Bank.BankAccountID)))
+        Next
+        Dim Checks As New TransactionList
+        Checks.DBFind(True, TransactionList.DBFindEnum.ByEntityID_Primary, Fund.EntityID)
+        Checks.ActivateFilter("TransactionType = " & CInt(Transaction.TransactionType.Check), "", DataViewRowState.CurrentRows)
+        Assert.Equal(4000L, CLng(Checks.Cast(Of Transaction).Single().WriteAmount))
+    End Sub
+
+End Class
