@@ -351,9 +351,10 @@ Public Class ucResidentForfeiture
                                     _BankAccount.BankAccountID)
 
                             Dim nTransactions As New TransactionList
-                            ' This tags the site-fund side of the forfeiture bill, so the run can
-                            ' be traced by ForfeitureID.
-                            nTransactions.DBFind(True, TransactionList.DBFindEnum.TransactionByID, BillID)
+                            ' This tags the site-fund side of the forfeiture bill (its payment to the
+                            ' fund, as a release's donation does), so the run can be traced by
+                            ' ForfeitureID and the payment disbursed.
+                            nTransactions.DBFind(True, TransactionList.DBFindEnum.TransactionByParentTransactionID, BillID)
                             If nTransactions.Count > 0 Then
                                 Dim nTransaction As Transaction = nTransactions(0)
                                 Dim TransDetail As New TransactionDetail

@@ -4,7 +4,7 @@ Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
 ''' Jobs run to their result through the screens: a bond paid from the resident screen's Bonds
-''' tab, a group of residents released by one check to a payee.
+''' tab, a group of residents released by one check to a payee, forfeited balances disbursed.
 ''' </summary>
 <Collection("Program")>
 Public Class JobResultTests
@@ -62,6 +62,55 @@ Public Class JobResultTests
         Dim Bonds As New TransactionList
         Bonds.DBFind(True, TransactionList.DBFindEnum.TransactionByID, BondID)
         Assert.True(30000L = CLng(Bonds.Item(0).ClrAmount), String.Join(vbLf, Seen))
+    End Sub
+
+    <Fact>
+    Public Sub ForfeitedBalancesAreDisbursedByOneCheckOfTheForfeitureFund()
+        Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+        Dim Fund As FinancialEntity = OpenSite.OpenEntity("FRF" & Tag, FinancialEntity.EntityGroupEnum.SiteFund, 0)
+        Fund.CheckPayTo = "State Treasurer " & Tag
+        Fund.DBUpdate()
+        Globals.GlobalSettings.LoadSiteFunds()
+        Dim First As FinancialEntity = OpenSite.OpenEntity("FFA" & Tag, FinancialEntity.EntityGroupEnum.Resident, 1000)
+        Dim Second As FinancialEntity = OpenSite.OpenEntity("FFB" & Tag, FinancialEntity.EntityGroupEnum.Resident, 2000)
+        Dim Saved As Long = Globals.GlobalSettings.UserOptions.ForfeitureEntityID
+        Globals.GlobalSettings.UserOptions.ForfeitureEntityID = Fund.EntityID
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Try
+            ' Forfeiture Collection of both residents' balances, answered Yes.
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Forfeiture Collection"))
+            Dim Collection As ucResidentForfeiture = DirectCast(Window.TopScreen(), ucResidentForfeiture)
+            For Each Resident As FinancialEntity In {First, Second}
+                Handler(Collection, "UcAccountFind1_ResidentSelected", {Resident, True})
+            Next
+            Window.OnDialog = Function(f As Form) ResidentBillingScreenTests.AnswerYes(f, Seen) OrElse ReportScreenTests.Record(Seen)(f)
+            Window.Watch(Sub() Handler(Collection, "cmdSave_Click"))
+            Assert.Equal(0L, CLng(Second.GetPrimaryAccountBalance(OpenSite.Bank.BankAccountID)))
+
+            ' Forfeiture Disbursement: both forfeitures included and paid by one check, not printed.
+            Window.OnDialog = ReportScreenTests.Record(Seen)
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Forfeiture Disbursement"))
+            Dim Disbursement As ucAccountForfeitureDisbursement = DirectCast(Window.TopScreen(), ucAccountForfeitureDisbursement)
+            Dim Grid As UltraGrid = MainWindowTests.Find(Of UltraGrid)(Disbursement, "gridTransactions")
+            For Each Row As UltraGridRow In Grid.Rows.Cast(Of UltraGridRow).Where(Function(r) {First.EntityID, Second.EntityID}.Contains(CLng(r.Cells("PrimaryEntityID").Value)))
+                Row.Cells("Include").Value = True
+                Handler(Disbursement, "CellValueChange", {Grid, New CellEventArgs(Row.Cells("Include"))})
+            Next
+            CType(MainWindowTests.Find(Of Control)(Disbursement, "chkPrintCheck"), Object).Checked = False
+            MainWindowTests.Find(Of Control)(Disbursement, "txtComment").Text = "Abandoned accounts"
+            Window.Watch(Sub() Handler(Disbursement, "cmdSave_Click"))
+        Finally
+            Window.Close()
+            Globals.GlobalSettings.UserOptions.ForfeitureEntityID = Saved
+        End Try
+        Dim Checks As New TransactionList
+        Checks.DBFind(True, TransactionList.DBFindEnum.ByEntityID_Primary, Fund.EntityID)
+        Checks.ActivateFilter("TransactionType = " & CInt(Transaction.TransactionType.Check), "", DataViewRowState.CurrentRows)
+        Dim Check As Transaction = Checks.Cast(Of Transaction).SingleOrDefault()
+        Assert.True(Check IsNot Nothing, String.Join(vbLf, Seen))
+        Assert.Equal(3000L, CLng(Check.WriteAmount))
+        Assert.Equal("State Treasurer " & Tag, Check.PayableTo)
     End Sub
 
     <Fact>
