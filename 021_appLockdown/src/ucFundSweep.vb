@@ -71,7 +71,7 @@ Public Class ucFundSweep
         LoadFundGroups()
 
         Me.Funds.DBFind(True, FinancialEntityList.DBFindEnum.FundsToSweep, FinancialEntity.EntityGroupEnum.SiteFund, _SweepableFundIDs, True)
-        Me.Accounts.DBFind(True, AccountList.DBFindEnum.AllByNumber, AccountList.AccountType.ASSET_BANK_ACCOUNT)
+        Me.Accounts.DBFind(True, AccountList.DBFindEnum.AllByNumber, AccountList.AccountType.LIAB_FUND_BALANCE)
         ' Must be loaded before the first bind; ParseFundAccount and InitializeRow exclude these
         ' funds.
         LoadCashDrawerFundIDs()
@@ -130,7 +130,7 @@ Public Class ucFundSweep
         Me._TransactionsForFund.Clear()
 
         If Me.chkCollections.Checked = False Then
-            Accounts.DBFind(True, AccountList.DBFindEnum.AllByNumber, AccountList.AccountType.ASSET_BANK_ACCOUNT)
+            Accounts.DBFind(True, AccountList.DBFindEnum.AllByNumber, AccountList.AccountType.LIAB_FUND_BALANCE)
             If Me.cmbBankAccount.SelectedItem IsNot Nothing Then
                 Me.Accounts.ActivateFilter("BankAccountID = " & CType(Me.cmbBankAccount.SelectedItem.DataValue, BankAccount).BankAccountID, "", DataViewRowState.CurrentRows)
             Else

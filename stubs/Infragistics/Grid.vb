@@ -825,7 +825,7 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             If MinWidth > 0 Then v.MinimumWidth = Math.Max(2, Math.Min(MinWidth, 65535))
             If _width > 0 OrElse v.Width < v.MinimumWidth Then v.Width = Math.Max(_width, v.MinimumWidth)
             Dim grid As UltraGrid = TryCast(v.DataGridView, UltraGrid)
-            v.ReadOnly = (_activation <> Activation.AllowEdit) OrElse (grid IsNot Nothing AndAlso grid.DisplayLayout.Override.AllowUpdate = DefaultableBoolean.False AndAlso _style <> ColumnStyle.Button)
+            v.ReadOnly = (_activation <> Activation.AllowEdit) OrElse (grid IsNot Nothing AndAlso grid.AllowUpdate = DefaultableBoolean.False AndAlso _style <> ColumnStyle.Button)
             If _format IsNot Nothing Then v.DefaultCellStyle.Format = _format
             If _nullText IsNot Nothing Then v.DefaultCellStyle.NullValue = _nullText
             If _cellAppearance.IsSet Then
@@ -1524,10 +1524,14 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             End If
         End Sub
 
+        ''' <summary>The band's AllowUpdate where it sets one, else the layout's, as Infragistics takes them.</summary>
+        Friend Function AllowUpdate() As DefaultableBoolean
+            Return If(DisplayLayout.Bands(0).Override.AllowUpdate <> DefaultableBoolean.Default, DisplayLayout.Bands(0).Override.AllowUpdate, DisplayLayout.Override.AllowUpdate)
+        End Function
         ''' <summary>Writes the layout's override onto the view.</summary>
         Friend Sub ApplyOverride()
             Dim o As UltraGridOverride = DisplayLayout.Override
-            MyBase.ReadOnly = (o.AllowUpdate = DefaultableBoolean.False)
+            MyBase.ReadOnly = (AllowUpdate() = DefaultableBoolean.False)
             AllowUserToAddRows = (o.AllowAddNew = AllowAddNew.Yes) AndAlso CanAddToSource()
             AllowUserToDeleteRows = (o.AllowDelete = DefaultableBoolean.True)
             MultiSelect = (o.SelectTypeRow = SelectType.Extended)
@@ -1972,6 +1976,9 @@ Namespace Global.Infragistics.Win.UltraWinGrid
                 Dim cell As UltraGridCell = CellAt(e.RowIndex, e.ColumnIndex)
                 If cell IsNot Nothing Then RaiseEvent ClickCellButton(Me, New CellEventArgs(cell))
             ElseIf TypeOf MyBase.Columns(e.ColumnIndex) Is DataGridViewCheckBoxColumn AndAlso Not MyBase.Columns(e.ColumnIndex).ReadOnly Then
+                ' Mono's view marks no cell dirty for a check box click, so its CellChange is raised here.
+                Dim cell As UltraGridCell = If(IsCurrentCellDirty, Nothing, CellAt(e.RowIndex, e.ColumnIndex))
+                If cell IsNot Nothing Then RaiseEvent CellChange(Me, New CellEventArgs(cell))
                 CommitEdit(DataGridViewDataErrorContexts.Commit)
             End If
         End Sub

@@ -4,7 +4,7 @@ Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
 ''' Jobs run to their result through the screens: a bond paid from the resident screen's Bonds
-''' tab, a group of residents released by one check to a payee, forfeited balances disbursed.
+''' tab, a group of residents released by one check to a payee, forfeited balances disbursed, a fund swept.
 ''' </summary>
 <Collection("Program")>
 Public Class JobResultTests
@@ -18,6 +18,15 @@ Public Class JobResultTests
         Catch ex As TargetInvocationException
             Throw ex.InnerException
         End Try
+    End Sub
+
+    ''' <summary>Ticks the row's check box cell with the space bar, as a user does.</summary>
+    Private Shared Sub Tick(ByVal Grid As UltraGrid, ByVal Row As UltraGridRow, ByVal Key As String)
+        Dim View As DataGridView = Grid
+        View.CurrentCell = View.Rows(Row.Index).Cells(Key)
+        For Each Name As String In {"OnKeyDown", "OnKeyUp"}
+            GetType(DataGridView).GetMethod(Name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(View, {New KeyEventArgs(Keys.Space)})
+        Next
     End Sub
 
     <Fact>
@@ -94,8 +103,7 @@ Public Class JobResultTests
             Dim Disbursement As ucAccountForfeitureDisbursement = DirectCast(Window.TopScreen(), ucAccountForfeitureDisbursement)
             Dim Grid As UltraGrid = MainWindowTests.Find(Of UltraGrid)(Disbursement, "gridTransactions")
             For Each Row As UltraGridRow In Grid.Rows.Cast(Of UltraGridRow).Where(Function(r) {First.EntityID, Second.EntityID}.Contains(CLng(r.Cells("PrimaryEntityID").Value)))
-                Row.Cells("Include").Value = True
-                Handler(Disbursement, "CellValueChange", {Grid, New CellEventArgs(Row.Cells("Include"))})
+                Tick(Grid, Row, "Include")
             Next
             CType(MainWindowTests.Find(Of Control)(Disbursement, "chkPrintCheck"), Object).Checked = False
             MainWindowTests.Find(Of Control)(Disbursement, "txtComment").Text = "Abandoned accounts"
@@ -111,6 +119,35 @@ Public Class JobResultTests
         Assert.True(Check IsNot Nothing, String.Join(vbLf, Seen))
         Assert.Equal(3000L, CLng(Check.WriteAmount))
         Assert.Equal("State Treasurer " & Tag, Check.PayableTo)
+    End Sub
+
+    <Fact>
+    Public Sub FundSweepMovesATickedFundsBalanceToTheSweepFund()
+        Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+        Dim SweepFund As FinancialEntity = OpenSite.OpenEntity("SWP" & Tag, FinancialEntity.EntityGroupEnum.SiteFund, 0)
+        Dim Fund As FinancialEntity = OpenSite.OpenEntity("SWF" & Tag, FinancialEntity.EntityGroupEnum.SiteFund, 0)
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("SWR" & Tag, FinancialEntity.EntityGroupEnum.Resident, 10200)
+        Resident.BillInternal(Nothing, Fund, 10200, "Commissary", Transaction.BillTypeEnum.SalesFees, CInt(OpenSite.Bank.BankAccountID), 0, Date.Now, Date.Now)
+        Dim Saved As Long = Globals.GlobalSettings.UserOptions.SweepEntityID
+        Globals.GlobalSettings.UserOptions.SweepEntityID = SweepFund.EntityID
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Window.OnDialog = ReportScreenTests.Record(Seen)
+        Try
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Sweep"))
+            Dim Screen As ucFundSweep = DirectCast(Window.TopScreen(), ucFundSweep)
+            Dim Grid As UltraGrid = MainWindowTests.Find(Of UltraGrid)(Screen, "gridFunds")
+            Dim Row As UltraGridRow = Grid.Rows.Cast(Of UltraGridRow).Single(Function(r) CLng(r.Cells("EntityID").Value) = Fund.EntityID)
+            Assert.Equal(102.0, CDbl(Row.Cells("Balance").Value))
+            Tick(Grid, Row, "Include")
+            MainWindowTests.Find(Of Control)(Screen, "txtComment").Text = "Month end"
+            Window.Watch(Sub() Handler(Screen, "cmdSave_Click"))
+        Finally
+            Window.Close()
+            Globals.GlobalSettings.UserOptions.SweepEntityID = Saved
+        End Try
+        Assert.True(0 = Fund.GetPrimaryAccountBalance(OpenSite.Bank.BankAccountID), String.Join(vbLf, Seen))
+        Assert.Equal(10200, SweepFund.GetPrimaryAccountBalance(OpenSite.Bank.BankAccountID))
     End Sub
 
     <Fact>
