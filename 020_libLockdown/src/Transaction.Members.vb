@@ -253,14 +253,21 @@ Partial Public Class Transaction
 
     ''' <summary>
     ''' Takes a debt out of TRIP: its debt number is saved in DebtNumbers under its TransactionID
-    ''' (the merge writes off and recertifies from there) and cleared from its detail.
+    ''' (the merge writes off and recertifies from there) and cleared from its detail and from its
+    ''' parent transfer's, which Certify TRIP Debt numbered with it.
     ''' </summary>
     Public Sub DecertifyTRIPDebt(ByVal Trans As Transaction, ByVal Entity As FinancialEntity, ByRef DebtNumbers As Hashtable)
         Trans.LoadDetail()
         If Trans.Detail Is Nothing OrElse Trans.Detail.DebtNumber.Length = 0 Then Return
         DebtNumbers(Trans.TransactionID) = Trans.Detail.DebtNumber
-        Trans.Detail.DebtNumber = ""
-        Trans.Detail.DBUpdate()
+        Dim Transfers As New TransactionList
+        Transfers.DBFind(True, TransactionList.DBFindEnum.TransactionByID, Trans.ParentTransactionID)
+        For Each Numbered As Transaction In Transfers.Cast(Of Transaction).Concat({Trans})
+            Numbered.LoadDetail()
+            If Numbered.Detail Is Nothing Then Continue For
+            Numbered.Detail.DebtNumber = ""
+            Numbered.Detail.DBUpdate()
+        Next
     End Sub
 
     ''' <summary>

@@ -4,7 +4,7 @@ Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
 ''' Jobs run to their result through the screens: a bond paid from the resident screen's Bonds
-''' tab, a group of residents released by one check to a payee, forfeited balances disbursed, a fund swept.
+''' tab, a group of residents released by one check to a payee, forfeited balances disbursed, a fund swept, a TRIP debt uncertified.
 ''' </summary>
 <Collection("Program")>
 Public Class JobResultTests
@@ -148,6 +148,45 @@ Public Class JobResultTests
         End Try
         Assert.True(0 = Fund.GetPrimaryAccountBalance(OpenSite.Bank.BankAccountID), String.Join(vbLf, Seen))
         Assert.Equal(10200, SweepFund.GetPrimaryAccountBalance(OpenSite.Bank.BankAccountID))
+    End Sub
+
+    <Fact>
+    Public Sub UncertifyDebtClearsTheDebtNumberOfTheDebtAndItsTransfer()
+        Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+        Dim Fund As FinancialEntity = OpenSite.OpenEntity("UDF" & Tag, FinancialEntity.EntityGroupEnum.SiteFund, 0)
+        Dim TRIPFund As FinancialEntity = OpenSite.OpenEntity("TRP" & Tag, FinancialEntity.EntityGroupEnum.SiteFund, 0)
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("UDR" & Tag, FinancialEntity.EntityGroupEnum.Resident, 0)
+        ' A $40.00 debt sent to the TRIP fund, then certified as Certify TRIP Debt numbers it: on
+        ' the new debt and on its transfer.
+        Dim Bills As New TransactionList
+        Bills.DBFind(True, TransactionList.DBFindEnum.TransactionByID, Resident.BillInternal(Nothing, Fund, 4000, "Medical", Transaction.BillTypeEnum.SalesFees, CInt(OpenSite.Bank.BankAccountID), 0, Date.Now, Date.Now))
+        Dim Bill As Transaction = Bills.Item(0)
+        Dim Transfer As New TransactionList
+        Transfer.DBFind(True, TransactionList.DBFindEnum.TransactionByID, Bill.TRIPDebtTransfer(Nothing, Bill, TRIPFund, "", Date.Now, Date.Now, ""))
+        Dim Debts As New TransactionList
+        Debts.DBFind(True, TransactionList.DBFindEnum.ChildBills, Transfer.Item(0).TransactionID)
+        Dim Debt As Transaction = Debts.Item(0)
+        Bill.CertifyTRIPDebt(Transfer.Item(0), "7741" & Tag.Length)
+        Bill.CertifyTRIPDebt(Debt, "7741" & Tag.Length)
+
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Window.OnDialog = ReportScreenTests.Record(Seen)
+        Try
+            Dim Screen As ucInmate = ResidentBillingScreenTests.OpenResidentScreen(Window)
+            Handler(Screen, "UcInmateFindDropdown1_InmateSelected", {Resident, True})
+            Handler(Screen, "DisplayDebt", {})
+            Dim Grid As UltraGrid = MainWindowTests.Find(Of UltraGrid)(Screen, "gridDebt")
+            Grid.Rows.Cast(Of UltraGridRow).Single(Function(r) CLng(r.Cells("TransactionID").Value) = Debt.TransactionID).Selected = True
+            Window.Watch(Sub() ScreenEntries.ClickItem(Screen, MainWindowTests.Find(Of UltraExplorerBar)(Screen, "UltraExplorerBar1"), "UncertifyDebt"))
+        Finally
+            Window.Close()
+        End Try
+        Dim Details As New TransactionDetailList
+        Details.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, Transfer.Item(0).TransactionID)
+        Details.DBFind(False, TransactionDetailList.DBFindEnum.ByTransactionID, Debt.TransactionID)
+        Assert.Equal(2, Details.Count)
+        Assert.True(Details.Cast(Of TransactionDetail).All(Function(d) d.DebtNumber = ""), String.Join(vbLf, Seen))
     End Sub
 
     <Fact>
