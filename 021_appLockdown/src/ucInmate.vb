@@ -104,7 +104,7 @@ Partial Public Class ucInmate
     ''' </summary>
     Private _ShowAllBonds As Boolean
     Private _ResidentPropertyList As libLockdown.ResidentPropertyList
-    Private _PropertyGroupList As libLockdown.PropertyGroupList
+    Private _PropertyGroupList As New libLockdown.PropertyGroupList
     Private _AllProperty As libLockdown.ResidentPropertyList
     Private _PayGrades As libLockdown.JobPayGradesList
     Private _Jobs As libLockdown.ResidentWorkerJobList

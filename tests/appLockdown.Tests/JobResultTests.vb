@@ -4,7 +4,7 @@ Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
 ''' Jobs run to their result through the screens: a bond paid from the resident screen's Bonds
-''' tab, a group of residents released by one check to a payee, forfeited balances disbursed, a fund swept, a TRIP debt uncertified.
+''' tab, a group of residents released by one check to a payee, forfeited balances disbursed, a fund swept, a TRIP debt uncertified, card dialogs cancelled.
 ''' </summary>
 <Collection("Program")>
 Public Class JobResultTests
@@ -187,6 +187,28 @@ Public Class JobResultTests
         Details.DBFind(False, TransactionDetailList.DBFindEnum.ByTransactionID, Debt.TransactionID)
         Assert.Equal(2, Details.Count)
         Assert.True(Details.Cast(Of TransactionDetail).All(Function(d) d.DebtNumber = ""), String.Join(vbLf, Seen))
+    End Sub
+
+    <Fact>
+    Public Sub StoreCardAndAssignSmartCardCancelledLeaveTheResidentScreenWorking()
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("STC" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 0)
+        Resident.SocialSecurityID = "123456789"
+        Resident.DBUpdate()
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Window.OnDialog = ReportScreenTests.Record(Seen)
+        Try
+            Dim Screen As ucInmate = ResidentBillingScreenTests.OpenResidentScreen(Window)
+            Handler(Screen, "UcInmateFindDropdown1_InmateSelected", {Resident, True})
+            ' Each dialog is closed unused, as a user cancels it, before the Property tab was opened.
+            For Each Key As String In {"Store Card", "Assign Smart Card"}
+                Window.Watch(Sub() ScreenEntries.ClickItem(Screen, MainWindowTests.Find(Of UltraExplorerBar)(Screen, "UltraExplorerBar1"), Key))
+            Next
+        Finally
+            Window.Close()
+        End Try
+        Assert.Equal({"frmDebitStoreSwipe", "frmResidentSmartCard"}, Seen.Where(Function(d) d.StartsWith("frm")).Distinct())
+        Assert.True(Seen.All(Function(d) d.StartsWith("frm")), String.Join(vbLf, Seen))
     End Sub
 
     <Fact>
