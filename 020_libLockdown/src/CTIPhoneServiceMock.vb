@@ -109,7 +109,7 @@ Public Class CTIPhoneServiceMock
 
 	Function SynchronizeAccounts(SynchronizeAccounts1 As SynchronizeAccounts) As SynchronizeAccountsResponse Implements ICTIPhoneService.SynchronizeAccounts
 		Dim DebitSVCResp = New SynchronizeAccountsResponse
-		Dim ResultObject(1) As ResponseObject
+		Dim ResultObject(0) As ResponseObject
 		ResultObject(0) = New ResponseObject
 		ResultObject(0).Success = True
 		DebitSVCResp.SynchronizeAccountsResult = ResultObject

@@ -4,7 +4,7 @@ Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
 ''' Jobs run to their result through the screens: a bond paid from the resident screen's Bonds
-''' tab, a group of residents released by one check to a payee, forfeited balances disbursed, a fund swept, a TRIP debt uncertified, card dialogs cancelled.
+''' tab, a group of residents released by one check to a payee, forfeited balances disbursed, a fund swept, a TRIP debt uncertified, card dialogs cancelled, PINs exported to the CTI mock.
 ''' </summary>
 <Collection("Program")>
 Public Class JobResultTests
@@ -209,6 +209,37 @@ Public Class JobResultTests
         End Try
         Assert.Equal({"frmDebitStoreSwipe", "frmResidentSmartCard"}, Seen.Where(Function(d) d.StartsWith("frm")).Distinct())
         Assert.True(Seen.All(Function(d) d.StartsWith("frm")), String.Join(vbLf, Seen))
+    End Sub
+
+    <Fact>
+    Public Sub ExportPINsSynchronizesTheResidentsWithTheCTIMock()
+        OpenSite.OpenEntity("PIN" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 0)
+        Dim Folder As String = Path.Combine(Path.GetTempPath(), "h46log-" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(Folder)
+        ' The CTI phone interface with the first commit's vendor mocks; the event log kept in files.
+        With Globals.GlobalSettings.UserOptions
+            .CTIDebitInterfaceEnabled = True
+            .EnableLocalDebitTimeMockups = True
+            .LogEventsInsteadOfEventViewer = True
+            .LogEventFolder = Folder
+        End With
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Window.OnDialog = ReportScreenTests.Record(Seen)
+        Try
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Export PINs"))
+        Finally
+            Window.Close()
+            With Globals.GlobalSettings.UserOptions
+                .CTIDebitInterfaceEnabled = False
+                .EnableLocalDebitTimeMockups = False
+                .LogEventsInsteadOfEventViewer = False
+            End With
+        End Try
+        Dim Log As String = String.Join(vbLf, Directory.GetFiles(Folder).Select(Function(f) File.ReadAllText(f)))
+        Directory.Delete(Folder, True)
+        Assert.Contains("MessageBoxForm [Export Complete]", Seen)
+        Assert.Matches("CTI Interface: [1-9][0-9]* accounts successfully synchronized", Log)
     End Sub
 
     <Fact>
