@@ -67,7 +67,9 @@ Public Class TFOrderIO
 		Spirit = 49
 		StandardInventory = 50
 		Syvonia = 51
-		SyvoniaResident = 52
+		' The one Syvonia format under the names its callers give it: the service's resident export
+		' and inventory file (SyvoniaResident) and the options' "Syvonia" item (stdSyvoniaFormat).
+		SyvoniaResident = Syvonia
 		TAB = 53
 		TCFormat = 54
 		TFFormatCalrevel = 55
@@ -84,7 +86,7 @@ Public Class TFOrderIO
 		' The options' "Cashless" export format: the cashless format the service's product import reads as CASHLESS.
 		stdProductOrderCashless = CASHLESS
 		stdShortFormat = 67
-		stdSyvoniaFormat = 68
+		stdSyvoniaFormat = Syvonia
 		stdTfAlternateFormat = 69
 		stdTfAlternateFormatX = 70
 		stdTfIvFormat = 71

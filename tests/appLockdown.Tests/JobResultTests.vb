@@ -4,7 +4,7 @@ Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
 ''' Jobs run to their result through the screens: a bond paid from the resident screen's Bonds
-''' tab, a group of residents released by one check to a payee, forfeited balances disbursed, a fund swept, a TRIP debt uncertified, card dialogs cancelled, PINs exported to the CTI mock.
+''' tab, a group of residents released by one check to a payee, forfeited balances disbursed, a fund swept, a TRIP debt uncertified, card dialogs cancelled, PINs exported to the CTI mock, Syvonia inventory levels imported.
 ''' </summary>
 <Collection("Program")>
 Public Class JobResultTests
@@ -240,6 +240,45 @@ Public Class JobResultTests
         Directory.Delete(Folder, True)
         Assert.Contains("MessageBoxForm [Export Complete]", Seen)
         Assert.Matches("CTI Interface: [1-9][0-9]* accounts successfully synchronized", Log)
+    End Sub
+
+    <Fact>
+    Public Sub SyvoniaInventoryImportAdjustsTheLevelsForTheOptionsSyvoniaFormat()
+        Dim Soap As New Product
+        Soap.ShortDescription = "SYVONIA SOAP"
+        Soap.OrderCode = New Random().Next(9000, 9999)
+        Soap.IsActive = True
+        Soap.DBNew()
+        Globals.GlobalSettings.LoadCustomerSites()
+        Globals.GlobalSettings.LoadInventoryLocations()
+        Dim FileName As String = Path.Combine(Path.GetTempPath(), "inventory" & Guid.NewGuid.ToString("N") & ".csv")
+        File.WriteAllText(FileName, Soap.OrderCode & ",7,1.25" & vbCrLf)
+        ' The export format the options' Syvonia item saves; the adjustment only (no price or
+        ' product changes) and the program's own file dialog.
+        Dim Options As UserOptions = Globals.GlobalSettings.UserOptions
+        Dim Format As TFOrderIO.OrderFormatEnum = Options.DefaultExportFormat
+        Options.DefaultExportFormat = TFOrderIO.OrderFormatEnum.stdSyvoniaFormat
+        Options.UnionInventoryImport = True
+        Options.UseSecureFileDialog = True
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Try
+            Window.OnDialog = Function(f As Form)
+                                  If Not TypeOf f Is frmSecureFileExplorer Then Return ReportScreenTests.Record(Seen)(f)
+                                  DirectCast(f, frmSecureFileExplorer).SelectedPath = FileName
+                                  f.DialogResult = DialogResult.OK
+                                  Return True
+                              End Function
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "SyvoniaInventoryImport"))
+        Finally
+            Window.Close()
+            Options.DefaultExportFormat = Format
+            Options.UnionInventoryImport = False
+            Options.UseSecureFileDialog = False
+            File.Delete(FileName)
+        End Try
+        Assert.Equal({"MessageBoxForm [Inventory Levels Imported.]"}, Seen)
+        Assert.Equal(7.0, CDbl(Soap.GetQtyOnHand(Nothing, Globals.GlobalSettings.InventoryLocations, Date.Now, True)))
     End Sub
 
     <Fact>
