@@ -18,6 +18,13 @@ Public Class frmAdd
     Private _StartKioskEntry As Boolean = False
     Private _PaymentTask As PaymentTasks = PaymentTasks.Deposit
     Private _TransactionPreBooking As PreBooking
+    ''' <summary>
+    ''' A kiosk entry's session on the booking kiosk service (001): the cash its acceptors take for
+    ''' the account, saved by the service as pending cash loads, is polled into the amount.
+    ''' </summary>
+    Private _Kiosk As BookingKiosk.Communication
+    Private _KioskLoads As New PendingCashLoadList
+    Private WithEvents _KioskPoll As New Timer With {.Interval = 500}
 
     Public Sub New()
 
@@ -176,12 +183,17 @@ Public Class frmAdd
                                                                      Date.Now, Date.Now, _PayOffBillIDs, "", "", True)
                         Else
                             TransactionID = PrimaryEntity.CashReceipt(GlobalSettings.Database, Nothing, UcAdd1.Amount, UcAdd1.Comment, UcAdd1.Type, Date.Now, Date.Now,
-                                                                      "", 0, 0, UcAdd1.IgnoreDebt, _PayOffBillIDs, "", 0, Nothing,
+                                                                      "", 0, 0, UcAdd1.IgnoreDebt, _PayOffBillIDs, "", If(_Kiosk Is Nothing, 0, GlobalSettings.UserOptions.KioskCashDrawer), Nothing,
                                                                       UcAdd1.Number, True, False, UcAdd1.Depositor, UcAdd1.DepositorAddress,
                                                                       Not _DisableCashDrawerFee, 0, False, UcAdd1.HoldFunds, HoldDays,
                                                                       "", False, False, BondPayment)
                         End If
 
+                        ' The kiosk's cash is in the receipt: its pending loads are processed.
+                        For Each CashLoad As PendingCashLoad In _KioskLoads
+                            CashLoad.Processed = True
+                            CashLoad.DBUpdate(Nothing)
+                        Next
                         If _TransactionPreBooking IsNot Nothing AndAlso TransactionID > 0 Then
                             ' The receipt is recorded on the pre-booking, which is saved first when new.
                             If _TransactionPreBooking.PreBookingID < 1 Then _TransactionPreBooking.DBNew(Nothing)
@@ -236,6 +248,34 @@ Public Class frmAdd
         UcAdd1.SetDefaultComment()
         UcAdd1.CashDrawer = GlobalSettings.CashDrawer
         UcAdd1.ShowWindowReceiptOption = GlobalSettings.UserOptions.PrintOptions.PrintWindowReceipt
+        If _StartKioskEntry AndAlso PrimaryEntity IsNot Nothing Then
+            ' The kiosk takes cash only, into its own cash drawer.
+            UcAdd1.Type = Transaction.AddTypeEnum.Cash
+            UcAdd1.Disable_cmbType = True
+            Try
+                _Kiosk = New BookingKiosk.Communication
+                _Kiosk.EnableKiosk(CStr(PrimaryEntity.EntityID), PrimaryEntity.DisplayName, 0)
+                _KioskPoll.Start()
+            Catch ex As Exception
+                _Kiosk = Nothing
+                MsgBox("The booking kiosk did not answer: " & ex.Message, MsgBoxStyle.Exclamation, "Kiosk Entry")
+            End Try
+        End If
+    End Sub
+
+    ''' <summary>On the service's signal of new credit, the account's unprocessed loads at this station make the amount.</summary>
+    Private Sub _KioskPoll_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles _KioskPoll.Tick
+        If Not _Kiosk.IsNewCredit Then Exit Sub
+        _KioskLoads = New PendingCashLoadList
+        _KioskLoads.DBFind(PendingCashLoadList.DBFindEnum.UnprocessedByEntityIDAndStationID, PrimaryEntity.EntityID, GlobalSettings.Station.StationID)
+        UcAdd1.Amount = _KioskLoads.Cast(Of PendingCashLoad).Sum(Function(l) CLng(l.Qty1Cent + 5 * l.Qty5Cent + 10 * l.Qty10Cent + 25 * l.Qty25Cent + 50 * l.Qty50Cent + 100 * (l.Qty100Cent + l.Qty1) +
+                                                                         200 * l.Qty2 + 500 * l.Qty5 + 1000 * l.Qty10 + 2000 * l.Qty20 + 5000 * l.Qty50 + 10000 * l.Qty100))
+    End Sub
+
+    Private Sub frmAdd_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        If _Kiosk Is Nothing Then Exit Sub
+        _KioskPoll.Stop()
+        _Kiosk.DisableKiosk()
     End Sub
 
 End Class

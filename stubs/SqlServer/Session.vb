@@ -363,7 +363,7 @@ Public Class Session
                 End If
             Case "WITH" : results.Add(Query(t))
             Case "INSERT"
-                results.Add(NonQuery(WithInsertColumns(t), &HC3))
+                results.Add(NonQuery(WithBitValues(WithInsertColumns(t)), &HC3))
             Case "DELETE", "MERGE"
                 results.Add(NonQuery(t, &HC4))
             Case "UPDATE"
@@ -489,6 +489,36 @@ Public Class Session
         result.Add(New Token(TokenKind.Sym, ")"))
         result.AddRange(t.Skip(e))
         Return result
+    End Function
+
+    ''' <summary>
+    ''' The strings 'True' and 'False' inserted into a bit column are 1 and 0, as SQL Server converts
+    ''' them (the kiosk service writes a pending cash load's Processed so); SQLite would keep the text.
+    ''' </summary>
+    Private Function WithBitValues(t As List(Of Token)) As List(Of Token)
+        Dim open As Integer = t.FindIndex(Function(x) x.IsSym("("))
+        Dim values As Integer = t.FindIndex(Function(x) x.IsWord("VALUES"))
+        If open < 0 OrElse values < open OrElse values + 1 >= t.Count Then Return t
+        Dim bits As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
+        Using c As SqliteCommand = _Cn.CreateCommand()
+            c.CommandText = "SELECT name FROM pragma_table_info(@t) WHERE upper(type) = 'BIT'"
+            c.Parameters.Add(New SqliteParameter("@t", t(open - 1).Text))
+            Using r As SqliteDataReader = c.ExecuteReader()
+                While r.Read()
+                    bits.Add(r.GetString(0))
+                End While
+            End Using
+        End Using
+        Dim cols As List(Of List(Of Token)) = TSqlTranslator.SplitTop(t, open + 1, TSqlTranslator.FindClose(t, open) - 1)
+        Dim vals As List(Of List(Of Token)) = TSqlTranslator.SplitTop(t, values + 2, TSqlTranslator.FindClose(t, values + 1) - 1)
+        For i As Integer = 0 To Math.Min(cols.Count, vals.Count) - 1
+            Dim v As List(Of Token) = vals(i)
+            If bits.Contains(cols(i)(0).Text) AndAlso v.Count = 1 AndAlso v(0).Kind = TokenKind.Str AndAlso (v(0).Text.Equals("True", StringComparison.OrdinalIgnoreCase) OrElse v(0).Text.Equals("False", StringComparison.OrdinalIgnoreCase)) Then
+                v(0).Text = If(v(0).Text.Equals("True", StringComparison.OrdinalIgnoreCase), "1", "0")
+                v(0).Kind = TokenKind.Num
+            End If
+        Next
+        Return t
     End Function
 
     Private Function Query(t As List(Of Token)) As StatementResult
