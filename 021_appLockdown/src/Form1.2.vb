@@ -987,6 +987,7 @@ Partial Public Class Form1
                 Case "Users"
                     Dim ufrm As New frmUsers
                     ufrm.ShowDialog()
+                    ufrm.Dispose()
 
                 Case "UserReports"
                     DisplayStack.ShowScreen(DisplayStack.DisplayScreenEnum.UserReports)

@@ -250,6 +250,9 @@ Partial Public Class Form1
             Me._AddForm = New frmAdd
             Me._AddForm.Location = New Point(Me.Location.X + (Me.Width / 2) - (Me._AddForm.Width / 2), Me.Location.Y + (Me.Height / 2) - (Me._AddForm.Height / 2))
             Me._AddForm.ShowDialog(Me)
+            ' Disposed here, as the bond form above: under Mono a dialog left to the finalizer
+            ' takes down the program when it showed a message box (the box stays owned by it).
+            Me._AddForm.Dispose()
             Me.RemoveFade()
         Catch ex As Exception
         End Try
@@ -288,6 +291,7 @@ Partial Public Class Form1
             Me._AddForm.ReceiveAndBill = ReceiveAndBill
             Me._AddForm.AllowManualMoneyInput = AllowManualMoneyInput
             Me._AddForm.ShowDialog(Me)
+            Me._AddForm.Dispose()
             Me.RemoveFade()
         Catch ex As Exception
         End Try
@@ -300,6 +304,7 @@ Partial Public Class Form1
             _CheckForm.SetPrimaryEntity(Inmate, True)
             _CheckForm.UcInmateFindDropdown1.ShowAccountForfeitureSiteFunds = False
             _CheckForm.ShowDialog(Me)
+            _CheckForm.Dispose()
             RemoveFade()
         Catch ex As Exception
         End Try
@@ -318,6 +323,7 @@ Partial Public Class Form1
             _CheckForm.WriteAmount = 0
             _CheckForm.SetPrimaryEntity(GlobalSettings.SiteFunds.Find(GlobalSettings.UserOptions.GeneralFundID()), True)
             _CheckForm.ShowDialog(Me)
+            _CheckForm.Dispose()
             RemoveFade()
         Catch ex As Exception
         End Try
@@ -337,6 +343,7 @@ Partial Public Class Form1
             relForm.CloseOnly = CloseOnly
             relForm.SetPrimaryEntity(Inmate, True)
             result = relForm.ShowDialog(Me)
+            relForm.Dispose()
         Catch ex As Exception
         Finally
             RemoveFade()
@@ -363,6 +370,7 @@ Partial Public Class Form1
             If Amount > 0 Then _BillForm.Amount = Amount
             _BillForm.SetPrimaryEntity(Inmate, True)
             _BillForm.ShowDialog(Me)
+            _BillForm.Dispose()
             RemoveFade()
         Catch ex As Exception
         End Try
@@ -373,6 +381,7 @@ Partial Public Class Form1
             _BillComboForm = New frmRepeatBillCombo
             _BillComboForm.Resident = Resident
             _BillComboForm.ShowDialog(Me)
+            _BillComboForm.Dispose()
             RemoveFade()
         Catch ex As Exception
         End Try
@@ -384,6 +393,7 @@ Partial Public Class Form1
             relForm.SetPrimaryEntity(Inmate, True)
             relForm.SingleEntry = SingleEntry
             relForm.ShowDialog(Me)
+            relForm.Dispose()
             RemoveFade()
         Catch ex As Exception
         End Try

@@ -4,7 +4,7 @@ Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
 ''' Jobs run to their result through the screens: a bond paid from the resident screen's Bonds
-''' tab, a group of residents released by one check to a payee, forfeited balances disbursed, a fund swept, a TRIP debt uncertified, card dialogs cancelled, PINs exported to the CTI mock, Syvonia inventory levels imported.
+''' tab, a group of residents released by one check to a payee, forfeited balances disbursed, a fund swept, a TRIP debt uncertified, card dialogs cancelled, PINs exported to the CTI mock, Syvonia inventory levels imported, dialogs that showed a message disposed.
 ''' </summary>
 <Collection("Program")>
 Public Class JobResultTests
@@ -279,6 +279,52 @@ Public Class JobResultTests
         End Try
         Assert.Equal({"MessageBoxForm [Inventory Levels Imported.]"}, Seen)
         Assert.Equal(7.0, CDbl(Soap.GetQtyOnHand(Nothing, Globals.GlobalSettings.InventoryLocations, Date.Now, True)))
+    End Sub
+
+    ''' <summary>
+    ''' Under Mono a message box shown over a dialog stays owned by it; the dialog left to the
+    ''' finalizer then lays itself out on the finalizer thread with fonts already finalized, and
+    ''' the process ends. Users and the resident screen's Receive Money each show one (saving
+    ''' nothing) and are closed; the collections after them leave the program running.
+    ''' </summary>
+    <Fact>
+    Public Sub DialogsThatShowedAMessageAreNotLeftToTheFinalizer()
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("FIN" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 1000)
+        Dim MainForm As Form1 = OptionsScreensTests.OpenMainWindow()
+        Dim Seen As New List(Of String)
+        ' Save is pressed on the dialog once; its message is answered, then the dialog is closed.
+        Dim Saved As Boolean = False
+        Dim Watch As New Timer With {.Interval = 200}
+        AddHandler Watch.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
+                                       If f Is MainForm OrElse Not f.Visible OrElse Not f.Modal OrElse TypeOf f Is frmFade Then Continue For
+                                       If f.GetType.Name = "MessageBoxForm" Then
+                                           Seen.Add(f.Text)
+                                           f.Close()
+                                       ElseIf Not Saved Then
+                                           Saved = True
+                                           Dim Save As Button = MainWindowTests.Find(Of Button)(f, "cmdSave")
+                                           f.BeginInvoke(New Action(AddressOf Save.PerformClick))
+                                       Else
+                                           f.Close()
+                                       End If
+                                   Next
+                               End Sub
+        Watch.Start()
+        Try
+            ReportScreenTests.ClickMenu(MainForm, "Users")
+            Saved = False
+            MainForm.InmateAdd(Resident, True, Nothing, False, False, True, frmAdd.PaymentTasks.Deposit)
+            For i As Integer = 1 To 3
+                GC.Collect()
+                GC.WaitForPendingFinalizers()
+                Application.DoEvents()
+            Next
+        Finally
+            Watch.Stop()
+            OptionsScreensTests.CloseMainWindow(MainForm)
+        End Try
+        Assert.Equal({"No User to Save", "No Amount"}, Seen)
     End Sub
 
     <Fact>
