@@ -8,8 +8,16 @@ Imports Infragistics.Win.UltraWinGrid
 ''' </summary>
 <Collection("Program")>
 Public Class JobResultTests
+    Implements IDisposable
 
     Public Sub New(ByVal Program As ProgramFixture)
+    End Sub
+
+    ''' <summary>The notices a test leaves open (receipts and reports that failed to print) are closed.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each Popup As frmMsgPopup In Application.OpenForms.OfType(Of frmMsgPopup).ToArray
+            Popup.Close()
+        Next
     End Sub
 
     Private Shared Sub Handler(ByVal Owner As Object, ByVal Name As String, Optional ByVal Args As Object() = Nothing)
@@ -107,6 +115,8 @@ Public Class JobResultTests
             Next
             CType(MainWindowTests.Find(Of Control)(Disbursement, "chkPrintCheck"), Object).Checked = False
             MainWindowTests.Find(Of Control)(Disbursement, "txtComment").Text = "Abandoned accounts"
+            ' A check number no other test wrote (those writing checks by number leave the last one behind).
+            MainWindowTests.Find(Of Control)(Disbursement, "txtCheckNumber").Text = CStr(New Random().Next(100000, 900000))
             Window.Watch(Sub() Handler(Disbursement, "cmdSave_Click"))
         Finally
             Window.Close()

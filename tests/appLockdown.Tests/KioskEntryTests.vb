@@ -10,11 +10,19 @@ Imports Infragistics.Win.UltraWinExplorerBar
 ''' </summary>
 <Collection("Program")>
 Public Class KioskEntryTests
+    Implements IDisposable
 
     Private ReadOnly _Program As ProgramFixture
 
     Public Sub New(ByVal Program As ProgramFixture)
         _Program = Program
+    End Sub
+
+    ''' <summary>The notices a test leaves open (receipts and reports that failed to print) are closed.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each Popup As frmMsgPopup In Application.OpenForms.OfType(Of frmMsgPopup).ToArray
+            Popup.Close()
+        Next
     End Sub
 
     Private Shared Function FreePort() As Integer
