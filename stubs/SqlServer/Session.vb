@@ -1,7 +1,7 @@
 ' Stand-in for SQL Server (stubs/SqlServer): one client's session. It holds the SQLite connection
 ' of the current database (other databases attached by name), the batch variables and the
 ' transaction, and runs T-SQL batches statement by statement (IF/ELSE, BEGIN/END, WHILE,
-' DECLARE/SET, EXEC of the system procedures the programs call, DDL and DML).
+' DECLARE/SET, cursors, EXEC of the system procedures the programs call, DDL and DML).
 Imports Mono.Data.Sqlite
 Imports System.Text.RegularExpressions
 
@@ -18,6 +18,10 @@ Public Class Session
     Private _TranCount As Integer
     Private _TranId As Long
     Private _TextColumns As Dictionary(Of String, Boolean)
+    ' Cursors: the query each was declared for, and the rows an open one has left to fetch.
+    Private ReadOnly _Cursors As New Dictionary(Of String, List(Of Token))(StringComparer.OrdinalIgnoreCase)
+    Private ReadOnly _CursorRows As New Dictionary(Of String, Queue(Of Object()))(StringComparer.OrdinalIgnoreCase)
+    Private _FetchStatus As Long = -1
     Public User As String = ""
 
     Private Class ReturnSignal
@@ -369,7 +373,21 @@ Public Class Session
             Case "UPDATE"
                 If t.Count > 1 AndAlso t(1).IsWord("STATISTICS") Then Return
                 results.Add(NonQuery(t, &HC5))
-            Case "DECLARE" : DeclareVariables(t)
+            Case "DECLARE"
+                If t.Count > 2 AndAlso t(2).IsWord("CURSOR") Then _Cursors(t(1).Text) = t.Skip(t.FindIndex(Function(x) x.IsWord("FOR")) + 1).ToList() Else DeclareVariables(t)
+            Case "OPEN" : _CursorRows(t(1).Text) = New Queue(Of Object())(Query(_Cursors(t(1).Text)).Rows)
+            Case "FETCH"
+                Dim into As Integer = t.FindIndex(Function(x) x.IsWord("INTO"))
+                Dim rows As Queue(Of Object()) = _CursorRows(t(into - 1).Text)
+                _FetchStatus = If(rows.Count > 0, 0, -1)
+                If rows.Count > 0 Then
+                    Dim row As Object() = rows.Dequeue()
+                    For k As Integer = 0 To row.Length - 1
+                        SetVariable(t(into + 1 + 2 * k).Text, row(k))
+                    Next
+                End If
+            Case "CLOSE" : _CursorRows.Remove(t(1).Text)
+            Case "DEALLOCATE" : _Cursors.Remove(t(1).Text)
             Case "SET"
                 If t.Count > 2 AndAlso t(1).Kind = TokenKind.Var Then
                     Dim value As Object = Evaluate(t.Skip(3).ToList())
@@ -621,7 +639,8 @@ Public Class Session
                 Raw("DROP VIEW IF EXISTS " & name)
                 Raw("CREATE VIEW " & name & " AS " & tr0.Translate(t.Skip(asAt + 1).ToList()))
             End If
-            Return ' ALTER DATABASE, ALTER INDEX ... REBUILD: nothing to do on SQLite
+            If t(1).IsWord("INDEX") AndAlso t.Last().IsWord("REBUILD") Then Raw("REINDEX " & New TSqlTranslator(Me).Emit(t.GetRange(4, t.Count - 5)))
+            Return ' ALTER DATABASE: nothing to do on SQLite
         End If
         Dim tr As New TSqlTranslator(Me)
         Dim k As Integer = 3
@@ -716,6 +735,8 @@ Public Class Session
                     value = If(_Vars.ContainsKey(v), _Vars(v), 0L)
                 ElseIf v = "@__trancount" Then
                     value = CLng(_TranCount)
+                ElseIf v = "@__fetch_status" Then
+                    value = _FetchStatus
                 ElseIf Not _Vars.TryGetValue(v, value) Then
                     Throw New SqlErrorException(137, "Must declare the scalar variable """ & v & """.", 15)
                 End If

@@ -125,7 +125,7 @@ Public Module TSqlLexer
     Private ReadOnly StatementWords As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase) From {
         "SELECT", "INSERT", "UPDATE", "DELETE", "DROP", "CREATE", "ALTER", "EXEC", "EXECUTE", "SET", "DECLARE",
         "BEGIN", "END", "ELSE", "PRINT", "RETURN", "IF", "RAISERROR", "COMMIT", "ROLLBACK", "SAVE", "TRUNCATE", "USE",
-        "WHILE", "DBCC", "BACKUP", "RESTORE", "GO", "CHECKPOINT", "GRANT", "DENY", "REVOKE"}
+        "WHILE", "DBCC", "BACKUP", "RESTORE", "GO", "CHECKPOINT", "GRANT", "DENY", "REVOKE", "OPEN", "FETCH", "CLOSE", "DEALLOCATE"}
 
     ''' <summary>True when tokens(pos) starts a new statement after the statement that began at start.</summary>
     Public Function StartsStatement(tokens As List(Of Token), start As Integer, pos As Integer) As Boolean

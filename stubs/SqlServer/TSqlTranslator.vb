@@ -368,7 +368,6 @@ Public Class TSqlTranslator
                 Case "@@SPID" : Return "51"
                 Case "@@VERSION" : Return "'Microsoft SQL Server stand-in on SQLite'"
                 Case "@@SERVERNAME" : Return "'SqlServer'"
-                Case "@@FETCH_STATUS" : Return "-1"
                 Case Else
                     Dim v As String = "@__" & name.Substring(2).ToLowerInvariant()
                     UsedVariables.Add(v)
@@ -386,6 +385,10 @@ Public Class TSqlTranslator
         If names.Count = 2 AndAlso names(0).Equals("sys", StringComparison.OrdinalIgnoreCase) Then Return "sys_" & names(1).ToLowerInvariant()
         If names.Count = 2 AndAlso names(0).Equals("INFORMATION_SCHEMA", StringComparison.OrdinalIgnoreCase) Then Return "INFORMATION_SCHEMA_" & names(1).ToUpperInvariant()
         If names.Count = 3 AndAlso names(1).Equals("sys", StringComparison.OrdinalIgnoreCase) Then Return "sys_" & names(2).ToLowerInvariant()
+        If names.Count = 3 AndAlso names(1).Equals("INFORMATION_SCHEMA", StringComparison.OrdinalIgnoreCase) AndAlso names(2).Equals("TABLES", StringComparison.OrdinalIgnoreCase) AndAlso _Ctx.SchemaFor(names(0)) IsNot Nothing Then
+            Return "(SELECT '" & names(0).Replace("'", "''") & "' AS TABLE_CATALOG, 'dbo' AS TABLE_SCHEMA, name AS TABLE_NAME, CASE type WHEN 'view' THEN 'VIEW' ELSE 'BASE TABLE' END AS TABLE_TYPE FROM " & QuoteName(_Ctx.SchemaFor(names(0))) & ".sqlite_master WHERE type IN ('table','view') AND name NOT LIKE 'sqlite%')"
+        End If
+        If names.Count = 3 AndAlso names(1).Equals("INFORMATION_SCHEMA", StringComparison.OrdinalIgnoreCase) Then Return "INFORMATION_SCHEMA_" & names(2).ToUpperInvariant()
         ' drop the schema part (dbo, or empty as in db..table), wherever it stands before the last part
         Dim schemaAfterFirst As Boolean = names.Count > 2 AndAlso (names(1).Length = 0 OrElse names(1).Equals("dbo", StringComparison.OrdinalIgnoreCase))
         For k As Integer = names.Count - 2 To 0 Step -1
