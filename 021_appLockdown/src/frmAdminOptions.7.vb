@@ -178,7 +178,7 @@ Partial Public Class frmAdminOptions
             dir = modGeneral.FolderBrowserDialogPath("Select your backup folder.  This should be on a different physical drive from your database.", libLockdown.Globals.GlobalSettings.SiteOptions.DBBackupPath)
 
             If dir <> "" Then
-                txtSharedFolder.Text = dir
+                txtBackupFolder.Text = dir
             End If
 
         Catch ex As Exception

@@ -86,4 +86,46 @@ Public Class AdminOptionsToolsTests
         Assert.Equal(Sites.Select(Function(n) "MessageBoxForm [Index Rebuild complete for " & n & ".]"), Seen)
     End Sub
 
+    ''' <summary>
+    ''' Answers Mono's folder dialog with the folder given, as picked in its tree, and OK.
+    ''' </summary>
+    Friend Shared Function ChooseFolder(ByVal Folder As String) As Func(Of Form, Boolean)
+        Return Function(f As Form)
+                   If f.GetType.Name <> "DialogForm" Then Return False
+                   Dim Dialog As Object = f.GetType.GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+                   Dialog.GetType.GetField("selectedPath", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(Dialog, Folder)
+                   f.AcceptButton.PerformClick()
+                   Return True
+               End Function
+    End Function
+
+    ''' <summary>
+    ''' The folder buttons, clicked on their tab with its interface chosen, put the folder chosen
+    ''' in the dialog into their own box; the backup folder's button (hidden, as the first commit
+    ''' has it) into the backup folder box, not the shared folder's.
+    ''' </summary>
+    <Fact>
+    Public Sub FolderButtonsPutTheChosenFolderInTheirBox()
+        Dim Folder As String = Path.Combine(Path.GetTempPath(), "chosen-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Folder)
+        Dim Boxes As New List(Of String)
+        InAdminOptions(Sub(d)
+                           Dim SharedBefore As String = d.Controls.Find("txtSharedFolder", True).First().Text
+                           Dim Backup As Control = d.Controls.Find("cmdBackupFolder", True).First()
+                           Backup.GetType.GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Backup, {EventArgs.Empty})
+                           Boxes.Add(d.Controls.Find("txtBackupFolder", True).First().Text)
+                           Assert.Equal(SharedBefore, d.Controls.Find("txtSharedFolder", True).First().Text)
+                           Dim Interfaces As CheckedListBox = d.Controls.Find("clbInterfaces", True).OfType(Of CheckedListBox).First()
+                           Interfaces.SetItemChecked(Interfaces.Items.Cast(Of Object).ToList.FindIndex(Function(i) i.ToString = "BluHorse"), True)
+                           For Each Pair As String In {"cmdJPayDepositImportFolder|txtJPayDepositImportFolder", "cmdJPayResidentExportFolder|txtJPayResidentExportFolder",
+                                                       "cmdZalnoriaBondImportFolder|txtZalnoriaBondImportFolder", "cmdCalendarEventFolder|txtCalendarEventFolder",
+                                                       "cmdIssueExportFolder|txtIssueExportFolder", "cmdBluHorseBondingImportFolder|txtBluHorseBondingFolder"}
+                               ClickOnItsTab(d, Pair.Split("|"c)(0))
+                               Boxes.Add(d.Controls.Find(Pair.Split("|"c)(1), True).First().Text)
+                           Next
+                       End Sub, ChooseFolder(Folder))
+        Directory.Delete(Folder)
+        Assert.Equal(Enumerable.Repeat(Folder, 7), Boxes)
+    End Sub
+
 End Class
