@@ -271,12 +271,12 @@ Public Class InvoiceDetailList
                             CommissionList.Add(InvoiceIDKey, CurrentCommissionExemptAmount)
                             CurrentCommissionExemptAmount = 0
                             If CommissionList.Count > 1 Then
-                                ' CurrentInvoiceItemList collects quoted invoice IDs for the
-                                ' ByMultipleInvoiceIDs query, for example "'12', '15'". A credit
+                                ' CurrentInvoiceItemList collects the invoice IDs for the
+                                ' ByMultipleInvoiceIDs query, for example "12, 15". A credit
                                 ' key still adds Row.InvoiceID, not the credit invoice ID.
-                                CurrentInvoiceItemList &= ", '" & Row.InvoiceID & "'"
+                                CurrentInvoiceItemList &= ", " & Row.InvoiceID
                             Else
-                                CurrentInvoiceItemList = "'" & Row.InvoiceID & "'"
+                                CurrentInvoiceItemList = CStr(Row.InvoiceID)
                             End If
                         Else
                             CommissionList(InvoiceIDKey) += CurrentCommissionExemptAmount

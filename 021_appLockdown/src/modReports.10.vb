@@ -1239,9 +1239,11 @@ Partial Module modReports
 
 #Region "Fund commissions"
 
-    ''' <summary>The sales tax (the jail's commissions) of the fund's sales in the period.</summary>
+    ''' <summary>The products the fund sold, with the sales tax collected and the jail's commission on them.</summary>
     Public Sub RunJailCommissionsReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal Fund As FinancialEntity, ByVal StartDate As Date, ByVal EndDate As Date, ByVal BankAccounts As BankAccountList)
-        RunSalesTaxReport(Destination, Fund, StartDate, EndDate, InventoryListType.AllProducts, InventorySortOrder.ByCode)
+        Dim Report As New rptProductSaleCommission With {.SaleEntity = Fund, .StartDate = StartDate, .EndDate = EndDate, .BankAccounts = BankAccounts}
+        Report.Products = GetInventoryProductList(InventoryListType.AllProducts, InventorySortOrder.ByCode, InventoryLocationsAll())
+        ShowTitled(Destination, Report, "Product Sales Tax", Fund.DisplayName & " " & StartDate.ToShortDateString & " to " & EndDate.ToShortDateString)
     End Sub
 
 #End Region

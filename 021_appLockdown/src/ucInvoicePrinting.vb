@@ -362,7 +362,7 @@ Public Class ucInvoicePrinting
             ' Commission details need one invoice, so period mode is refused.
             If Not Me.lblPeriodReporting.Visible Then
                 MessageBox.Show("This report may only be run for a single invoice", "")
-            Else
+            ElseIf objInvoice IsNot Nothing Then
                 modReports.RunCommissionTransferDetailReport(Destination, CInt(objInvoice.InvoiceID))
             End If
         End If
