@@ -1424,8 +1424,11 @@ Namespace Global.Infragistics.Win.UltraWinGrid
                     _boundList = New SortableListView(list)
                     MyBase.DataSource = _boundList
                 Else
-                    MyBase.DataMember = _member
+                    ' A data set without a member shows its first table, as the grid's first band. The
+                    ' member is set after the source: Mono's view clears it when the source changes.
+                    If _member = "" AndAlso TypeOf _source Is System.Data.DataSet Then _member = DirectCast(_source, System.Data.DataSet).Tables(0).TableName
                     MyBase.DataSource = _source
+                    MyBase.DataMember = _member
                     _boundList = TryCast(list, IBindingList)
                 End If
                 If _boundList IsNot Nothing Then AddHandler _boundList.ListChanged, AddressOf BoundListChanged

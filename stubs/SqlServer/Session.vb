@@ -418,7 +418,7 @@ Public Class Session
             Case "BACKUP"
                 If t(1).IsWord("DATABASE") Then Backup(t)
             Case "RESTORE"
-                Throw New SqlErrorException(3013, "RESTORE DATABASE is not supported by this server.")
+                If t(1).IsWord("DATABASE") Then Restore(t) Else Throw New SqlErrorException(3013, "RESTORE " & t(1).Text & " is not supported by this server.")
             Case "PRINT", "DBCC", "CHECKPOINT", "GRANT", "DENY", "REVOKE", "GO"
             Case Else
                 If w.StartsWith("SP_") AndAlso t(0).Kind = TokenKind.Word Then
@@ -588,6 +588,15 @@ Public Class Session
         If File.Exists(target) Then File.Delete(target)
         Dim schema As String = SchemaFor(name)
         Raw("VACUUM " & If(schema Is Nothing, "main", TSqlTranslator.QuoteName(schema)) & " INTO '" & target.Replace("'", "''") & "'")
+    End Sub
+
+    ''' <summary>A backup (the database file BACKUP wrote) becomes the new database; its MOVE targets are the server's own.</summary>
+    Private Sub Restore(t As List(Of Token))
+        Dim diskAt As Integer = t.FindIndex(Function(x) x.IsWord("DISK"))
+        Dim source As String = Convert.ToString(Evaluate(t.Skip(diskAt + 2).Take(1).ToList())).Replace("\"c, "/"c)
+        If _Host.Exists(t(2).Text) Then Throw New SqlErrorException(3154, "The backup set holds a backup of a database other than the existing '" & t(2).Text & "' database.")
+        If Not File.Exists(source) Then Throw New SqlErrorException(3201, "Cannot open backup device '" & source & "'. Operating system error 2(The system cannot find the file specified.).")
+        File.Copy(source, _Host.FileOf(t(2).Text))
     End Sub
 
 #End Region

@@ -128,4 +128,158 @@ Public Class AdminOptionsToolsTests
         Assert.Equal(Enumerable.Repeat(Folder, 7), Boxes)
     End Sub
 
+    ''' <summary>
+    ''' Answers the dialogs in turn with the entries given: a message box by the button of that
+    ''' text, the access code and input boxes by typing the entry and OK, a file dialog by typing
+    ''' the file's name and OK. A dialog that comes when no entry is left is not answered.
+    ''' </summary>
+    Friend Shared Function Answers(ByVal ParamArray Entries As String()) As Func(Of Form, Boolean)
+        Dim Script As New Queue(Of String)(Entries)
+        Return Function(f As Form)
+                   If Script.Count = 0 Then Return False
+                   Dim Entry As String = Script.Dequeue()
+                   Dim Controls As New List(Of Control)
+                   Dim Walk As Action(Of Control) = Nothing
+                   Walk = Sub(c)
+                              Controls.Add(c)
+                              For Each Child As Control In c.Controls
+                                  Walk(Child)
+                              Next
+                          End Sub
+                   Walk(f)
+                   If f.GetType.Name = "MessageBoxForm" Then
+                       Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = Entry).PerformClick()
+                   ElseIf f.GetType.Name = "DialogForm" Then
+                       Dim Dialog As Object = f.GetType.GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+                       DirectCast(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Dialog), ComboBox).Text = Entry
+                       f.AcceptButton.PerformClick()
+                   Else
+                       Dim Box As Control = If(Controls.FirstOrDefault(Function(c) c.Name = "txtData"), Controls.OfType(Of TextBox).First())
+                       Box.Text = Entry
+                       Dim OK As Control = If(Controls.FirstOrDefault(Function(c) c.Name = "cmdOK"), CType(f.AcceptButton, Control))
+                       DirectCast(OK, Button).PerformClick()
+                   End If
+                   Return True
+               End Function
+    End Function
+
+    ''' <summary>
+    ''' SQL Browser, behind its warning and access code, runs the query typed and shows its rows
+    ''' (the grid stand-in showed a data set's tables, not the rows of its table).
+    ''' </summary>
+    <Fact>
+    Public Sub SqlBrowserShowsTheRowsOfTheQuery()
+        Dim Names As New List(Of String)
+        Dim Seen As List(Of String) = InAdminOptions(Sub(d)
+                                                         ClickOnItsTab(d, "lblSQLBrowser")
+                                                         Dim Browser As Control = TFGlobals.MainForm.Controls.Find("MainPanel", True).Single().Controls.OfType(Of ucSQLBrowser).Single()
+                                                         Browser.Controls.Find("txtQuery", True).Single().Text = "SELECT Name FROM Entities WHERE EntityID <= 3 ORDER BY EntityID"
+                                                         DirectCast(Browser.Controls.Find("cmdQuery", True).Single(), Button).PerformClick()
+                                                         For Each Row As Infragistics.Win.UltraWinGrid.UltraGridRow In MainWindowTests.Find(Of Infragistics.Win.UltraWinGrid.UltraGrid)(Browser, "gridSQL").Rows
+                                                             Names.Add(CStr(Row.Cells("Name").Value))
+                                                         Next
+                                                     End Sub, Answers("Yes", "TURTLE"))
+        Assert.Equal(2, Seen.Count)
+        Assert.Equal({"Commissary", "General Fund", "Over / Short"}, Names)
+    End Sub
+
+    ''' <summary>
+    ''' With the backup folder typed and saved: Backup Now writes the site's backup, Restore makes
+    ''' a new site from it that holds the site's residents, and Delete Site removes that site again
+    ''' (the SQL Server stand-in refused RESTORE).
+    ''' </summary>
+    <Fact>
+    Public Sub BackupNowAndRestoreMakeASiteWithTheResidentsAndDeleteSiteRemovesIt()
+        Dim Folder As String = Path.Combine(Path.GetTempPath(), "backups-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Folder)
+        Dim Tag As String = Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("BAK" & Tag, FinancialEntity.EntityGroupEnum.Resident, 700)
+        InAdminOptions(Sub(d)
+                           d.Controls.Find("txtBackupFolder", True).Single().Text = Folder
+                           ClickOnItsTab(d, "cmdSave")
+                       End Sub)
+        Dim Backup As String = Path.Combine(Folder, Globals.GlobalSettings.Site.Code.Trim & "_MAN.bak")
+        Dim Seen As List(Of String) = InAdminOptions(Sub(d)
+                                                         ClickOnItsTab(d, "cmdBackupNow")
+                                                         ClickOnItsTab(d, "cmdRestore")
+                                                     End Sub, Answers("OK", "Yes", "Restored " & Tag, Backup, "OK"))
+        Assert.Contains("MessageBoxForm [Restore successful.]", Seen)
+        Dim Sites As New SiteList
+        Sites.DBFind(SiteList.DBFindEnum.All, 0)
+        Dim Restored As Site = Sites.Cast(Of Site).Single(Function(s) s.Name = "Restored " & Tag)
+        Assert.Equal(1, CInt(Globals.GlobalSettings.Database.SQLScalar("SELECT COUNT(*) FROM " & Restored.DBName & ".dbo.Entities WHERE EntityID = @ID", {New System.Data.SqlClient.SqlParameter("@ID", Resident.EntityID)})))
+        Seen = InAdminOptions(Sub(d)
+                                  Dim Combo As Infragistics.Win.UltraWinEditors.UltraComboEditor = MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(d, "cmbActiveSites")
+                                  For i As Integer = 0 To Combo.Items.Count - 1
+                                      If CType(Combo.Items(i).DataValue, Site).SiteID = Restored.SiteID Then Combo.SelectedIndex = i
+                                  Next
+                                  ClickOnItsTab(d, "cmdDBDelete")
+                              End Sub, Answers("Yes", "ABC123", "OK"))
+        Assert.Contains("MessageBoxForm [Site backed up and deleted from the server.]", Seen)
+        Sites.DBFind(SiteList.DBFindEnum.All, 0)
+        Assert.DoesNotContain(Sites.Cast(Of Site), Function(s) s.Name = "Restored " & Tag)
+    End Sub
+
+    ''' <summary>
+    ''' Archive, run on the database server's station, keeps the site as it was in a new archive
+    ''' site and leaves the site without its residents and transactions (on a site of its own).
+    ''' </summary>
+    <Fact>
+    Public Sub ArchiveOnTheServerKeepsTheSiteInAnArchiveSiteAndEmptiesIt()
+        ResidentScreenTests.OnANewSite("ARCHIVED SITE",
+            Sub()
+                Dim Folder As String = Path.Combine(Path.GetTempPath(), "archive-" & Guid.NewGuid().ToString("N"))
+                Directory.CreateDirectory(Folder)
+                Globals.GlobalSettings.SiteOptions.DBBackupPath = Folder
+                Dim Resident As FinancialEntity = OpenSite.OpenEntity("ARCHIVED1", FinancialEntity.EntityGroupEnum.Resident, 500)
+                ' The station is the server: config.ini names the server by the station's name.
+                Dim Server As String = Globals.GlobalSettings.StationConfig.ServerName
+                Globals.GlobalSettings.StationConfig.ServerName = Globals.GlobalSettings.Station.Name
+                Dim Seen As List(Of String)
+                Try
+                    Seen = InAdminOptions(Sub(d) ClickOnItsTab(d, "cmdArchive"), Answers("Yes", "<ARCHIVE_PASSWORD>", "OK"))
+                Finally
+                    Globals.GlobalSettings.StationConfig.ServerName = Server
+                End Try
+                Assert.Contains("MessageBoxForm [Archive Complete.]", Seen)
+                Dim Sites As New SiteList
+                Sites.DBFind(SiteList.DBFindEnum.All, 0)
+                Dim Archive As Site = Sites.Cast(Of Site).Single(Function(s) s.Name = "ARCHIVE ARCHIVED SITE")
+                Assert.Equal(1, CInt(Globals.GlobalSettings.Database.SQLScalar("SELECT COUNT(*) FROM " & Archive.DBName & ".dbo.Entities WHERE EntityID = " & Resident.EntityID)))
+                Assert.Equal(0, CInt(Globals.GlobalSettings.Database.SQLScalar("SELECT COUNT(*) FROM Entities WHERE EntityID = " & Resident.EntityID)))
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Transaction Void Import, behind its access code, voids the transactions its file lists (a
+    ''' resident's bill, whose amount comes back to him); Edit Priorities gives an option the
+    ''' priority chosen on its icon.
+    ''' </summary>
+    <Fact>
+    Public Sub VoidImportVoidsTheListedBillAndEditPrioritiesSavesThePriorityChosen()
+        Dim Tag As String = Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("VOID" & Tag, FinancialEntity.EntityGroupEnum.Resident, 1500)
+        Dim Fund As FinancialEntity = OpenSite.OpenEntity("FVOID" & Tag, FinancialEntity.EntityGroupEnum.SiteFund, 0)
+        Dim Bill As Long = Resident.BillInternal(Nothing, Fund, 400, "Haircut", Transaction.BillTypeEnum.SalesFees, CInt(OpenSite.Bank.BankAccountID), 0, Date.Now, Date.Now)
+        Dim Voids As String = Path.Combine(Path.GetTempPath(), "voids-" & Tag & ".txt")
+        File.WriteAllText(Voids, Bill & vbCrLf)
+        InAdminOptions(Sub(d) ClickOnItsTab(d, "lblTransactionVoidImport"), Answers("<VOID_IMPORT_PASSWORD>", Voids))
+        Assert.Equal(1500L, Resident.GetPrimaryAccountBalance(OpenSite.Bank.BankAccountID))
+        Dim Hash As String = Globals.GlobalSettings.UserOptions.ControlHash("chkAutoUpdate")
+        Dim Before As clDatabase.Registry.Priority = Globals.GlobalSettings.Registry.GetSettingPriorityDB(Hash, Globals.GlobalSettings.Database)
+        Try
+            InAdminOptions(Sub(d)
+                               ClickOnItsTab(d, "cmdEditPriorities")
+                               ClickOnItsTab(d, "picchkAutoUpdate")
+                           End Sub, Function(f)
+                                        If Not TypeOf f Is frmEditPriority Then Return Answers("<PRIORITY_PASSWORD>")(f)
+                                        DirectCast(f.Controls.Find("cmdStation", True).Single(), Button).PerformClick()
+                                        Return True
+                                    End Function)
+            Assert.Equal(clDatabase.Registry.Priority.Station, Globals.GlobalSettings.Registry.GetSettingPriorityDB(Hash, Globals.GlobalSettings.Database))
+        Finally
+            Globals.GlobalSettings.Registry.SaveSettingPriorityDB(Hash, Before, Globals.GlobalSettings.Database)
+        End Try
+    End Sub
+
 End Class
