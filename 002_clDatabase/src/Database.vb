@@ -1231,16 +1231,17 @@ Public Class Database
 
     ''' <summary>
     ''' The Index rises until the name and index pair is unused, so a third criterion on the same
-    ''' name gets Index 2. GroupID 0 is the core group.
+    ''' name gets Index 2. GroupID 0 is the core group. With the test left out the parameter
+    ''' tests Equal, or, given an order, only sorts.
     ''' </summary>
-    Public Sub AddSelectParameter(ByVal Name As String, ByVal Value As Object, Optional ByVal Test As SearchParameter.ParamTestEnum = SearchParameter.ParamTestEnum.Equal, _
+    Public Sub AddSelectParameter(ByVal Name As String, ByVal Value As Object, Optional ByVal Test As SearchParameter.ParamTestEnum = CType(-1, SearchParameter.ParamTestEnum), _
                                   Optional ByVal Order As SearchParameter.OrderCriteriaEnum = SearchParameter.OrderCriteriaEnum.None, Optional ByVal IsJoin As Boolean = False, Optional ByVal GroupID As Long = 0)
         Dim param As New SearchParameter
         SyncLock _ThreadLock
             'Set the default ParameterCriteria values
             param.ParamName = Name
             param.ParamValue = Value
-            param.WhereTest = Test
+            param.WhereTest = If(Test >= 0, Test, If(Order = SearchParameter.OrderCriteriaEnum.None, SearchParameter.ParamTestEnum.Equal, SearchParameter.ParamTestEnum.NoTest))
             param.OrderCriteria = Order
             param.Index = 0
             param.GroupID = GroupID

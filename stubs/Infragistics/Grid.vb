@@ -1729,9 +1729,16 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             Finally
                 _settingValue = False
             End Try
-            RaiseEvent AfterCellUpdate(Me, New CellEventArgs(cell))
+            ' As the grid's events, AfterCellUpdate does not fire again from within its handler.
+            If _inAfterCellUpdate Then Return
+            _inAfterCellUpdate = True
+            Try
+                RaiseEvent AfterCellUpdate(Me, New CellEventArgs(cell))
+            Finally
+                _inAfterCellUpdate = False
+            End Try
         End Sub
-        Private _settingValue As Boolean
+        Private _settingValue As Boolean, _inAfterCellUpdate As Boolean
 
         Friend Function CellAt(rowIndex As Integer, columnIndex As Integer) As UltraGridCell
             If rowIndex < 0 OrElse columnIndex < 0 OrElse rowIndex >= MyBase.Rows.Count Then Return Nothing
