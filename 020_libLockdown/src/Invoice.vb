@@ -460,6 +460,8 @@ Public Class Invoice
                 d.TaxRate3 = If(price.IsTaxable3, price.TaxRate3, 0)
                 d.TaxRate4 = If(price.IsTaxable4, price.TaxRate4, 0)
                 d.CalculateTotals()
+                ' An onsite sale takes its units out of the sale entity's inventory location.
+                If IsOnsite AndAlso saleEntity IsNot Nothing AndAlso saleEntity.InventoryID > 0 Then InvoiceTransaction.InventorySaleItem(InvoiceTransaction, saleEntity.InventoryID, line.ProductID, line.Quantity, d.SubTotalAmount, 0, "", DateFinalized, DateFinalized, "")
                 residentTotal += d.TotalAmount
                 line.IsPosted = True
                 line.InvoiceID = InvoiceID

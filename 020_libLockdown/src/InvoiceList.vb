@@ -411,10 +411,11 @@ Public Class InvoiceList
     Private Shared Function ToInvoiceIDList(ByVal Value As Object) As String
         Dim ids As New List(Of String)
         ' Every comma-separated part must parse as a whole number, or a FormatException is thrown
-        ' before any query runs. Only a leading sign is accepted after trimming, so " 12, -3,+7"
-        ' becomes "12,-3,7". An empty or Nothing value yields a single empty part and throws.
+        ' before any query runs. Only a leading sign is accepted after trimming spaces and quotes,
+        ' so " 12, -3,'+7'" becomes "12,-3,7". An empty or Nothing value yields a single empty part
+        ' and throws.
         For Each part As String In CStr(Value).Split(","c)
-            ids.Add(Long.Parse(part.Trim(), System.Globalization.NumberStyles.AllowLeadingSign, System.Globalization.CultureInfo.InvariantCulture).ToString(System.Globalization.CultureInfo.InvariantCulture))
+            ids.Add(Long.Parse(part.Trim().Trim("'"c), System.Globalization.NumberStyles.AllowLeadingSign, System.Globalization.CultureInfo.InvariantCulture).ToString(System.Globalization.CultureInfo.InvariantCulture))
         Next
         Return String.Join(",", ids)
     End Function

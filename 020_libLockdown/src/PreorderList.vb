@@ -159,6 +159,11 @@ Public Class PreorderList
     End Sub
 
     Private Sub AddFilterParameters(ByVal SaleEntityID As Integer, ByVal CustomerSiteID As Integer)
+        ' The inventory's and the price list's products are found before this find's parameters
+        ' go onto the shared database (a find run between would take them).
+        Dim inv As New InventoryProductList, prices As New ProductPriceList
+        If _FilterSet AndAlso _FilterInventoryID > 0 Then inv.DBFind(True, InventoryProductList.DBFindEnum.ByInventoryID, _FilterInventoryID)
+        If _FilterSet AndAlso _FilterPriceListID > 0 Then prices.DBFind(ProductPriceList.DBFindEnum.ByPriceListID, _FilterPriceListID)
         With Globals.GlobalSettings.Database
             .AddSelectParameter("IsPosted", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
             .AddSelectParameter("SaleEntityID", SaleEntityID, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
@@ -170,8 +175,6 @@ Public Class PreorderList
             .AddSelectParameter("RemoteEntityID", 0, If(_FilterIsCollect, SearchParameter.ParamTestEnum.GreaterThan, SearchParameter.ParamTestEnum.Equal), SearchParameter.OrderCriteriaEnum.None, False, 0)
             .AddSelectParameter("VendingMachineID", 0, If(_FilterIsVendPost, SearchParameter.ParamTestEnum.GreaterThan, SearchParameter.ParamTestEnum.Equal), SearchParameter.OrderCriteriaEnum.None, False, 0)
             If _FilterInventoryID > 0 Then
-                Dim inv As New InventoryProductList
-                inv.DBFind(True, InventoryProductList.DBFindEnum.ByInventoryID, _FilterInventoryID)
                 Dim sb As New System.Text.StringBuilder("(-1")
                 For Each ip As InventoryProduct In inv
                     If ip.IsOnsiteItem Then sb.Append(",").Append(ip.ProductID)
@@ -179,8 +182,6 @@ Public Class PreorderList
                 .AddSelectParameter("ProductID", sb.Append(")").ToString, If(_FilterIsOnsite, SearchParameter.ParamTestEnum.InList, SearchParameter.ParamTestEnum.NotInList), SearchParameter.OrderCriteriaEnum.None, False, 0)
             End If
             If _FilterPriceListID > 0 Then
-                Dim prices As New ProductPriceList
-                prices.DBFind(ProductPriceList.DBFindEnum.ByPriceListID, _FilterPriceListID)
                 .AddSelectParameter("ProductID", prices.BuildIDList(ProductPriceList.IDListTypeEnum.ProductID), SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None, False, 0)
             End If
         End With

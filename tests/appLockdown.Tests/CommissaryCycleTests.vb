@@ -1,0 +1,261 @@
+Imports System.Reflection
+Imports Infragistics.Win.UltraWinGrid
+
+''' <summary>
+''' The selling cycle of the commissary run through its screens: stock bought on a purchase order
+''' and received, residents' orders entered and posted, a line credited, the invoice reported.
+''' </summary>
+<Collection("Program")>
+Public Class CommissaryCycleTests
+
+    Public Sub New(ByVal Program As ProgramFixture)
+    End Sub
+
+    Friend Shared Sub Handle(ByVal Owner As Object, ByVal Handler As String, Optional ByVal e As EventArgs = Nothing)
+        Try
+            Owner.GetType.GetMethod(Handler, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public).Invoke(Owner, {Owner, If(e, EventArgs.Empty)})
+        Catch ex As TargetInvocationException
+            Throw ex.InnerException
+        End Try
+    End Sub
+
+    Friend Shared Function Rows(ByVal Owner As Control, ByVal Grid As String) As List(Of UltraGridRow)
+        Return MainWindowTests.Find(Of UltraGrid)(Owner, Grid).Rows.Cast(Of UltraGridRow).ToList()
+    End Function
+
+    Private Shared Function MessageOf(ByVal f As Form) As String
+        Dim t As FieldInfo = f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Return f.GetType.Name & ":" & f.Text & If(t Is Nothing, "", " [" & CStr(t.GetValue(f)) & "]")
+    End Function
+
+    ''' <summary>
+    ''' The stock of a commissary: the onsite store and its fund (ProductOrderScreenTests), a
+    ''' vendor, and two products priced on the store's list, stocked at the fund's location and
+    ''' sold by the vendor.
+    ''' </summary>
+    Friend Class Stock
+        Public Vendor As FinancialEntity
+        Public Location As FinancialEntity
+        Public Products As New List(Of Product)
+
+        Public Sub New(ByVal Prices As Integer(), ByVal TaxRate As Double)
+            ProductOrderScreenTests.SetUpCommissary()
+            Dim Fund As FinancialEntity = Globals.GlobalSettings.SiteFunds.Cast(Of FinancialEntity).First(Function(f) f.EntityID = Globals.GlobalSettings.UserOptions.DefaultSaleEntityID)
+            Dim Locations As New FinancialEntityList
+            Locations.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Fund.InventoryID)
+            Location = Locations(0)
+            ' The store's tax, which its list's taxable prices take.
+            Dim Store As CustomerDetail = Globals.GlobalSettings.CustomerSiteDetails.Find(Fund.CustomerID)
+            Store.TaxRate = CInt(TaxRate * Product.TaxRateMultiplier)
+            Store.DBUpdate()
+            Dim PriceListID As Long = Store.PriceListID
+            Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 5).ToUpper
+            Vendor = New FinancialEntityList().NewEntity
+            Vendor.Name = "Vendor " & Tag
+            Vendor.EntityGroup = FinancialEntity.EntityGroupEnum.Vendor
+            Vendor.IsActive = True
+            Vendor.OpenEntity(Globals.GlobalSettings.Database, 0L, Transaction.AddTypeEnum.Normal, "", False, Now, Now, "", 0L, 0L, False)
+            ' Codes the site has not used, within the order entry's code range.
+            Dim Code As Integer = 8100
+            While Enumerable.Range(Code, Prices.Length).Any(Function(c) Globals.GlobalSettings.SiteProducts.Find(ProductList.FindEnum.ByOrderCode, c) IsNot Nothing)
+                Code += Prices.Length
+            End While
+            For i As Integer = 0 To Prices.Length - 1
+                Dim p As Product = New ProductList().NewProduct
+                p.OrderCode = Code + i
+                p.ShortDescription = {"SOAP ", "COMB ", "PEN "}(i) & Tag
+                p.IsActive = True
+                p.GroupID = Globals.GlobalSettings.SiteProductGroups(0).GroupID
+                p.DBNew()
+                Products.Add(p)
+                Dim Price As New ProductPrice
+                Price.PriceListID = PriceListID
+                Price.ProductID = p.ProductID
+                Price.ResidentPrice = Prices(i)
+                Price.IsActive = True
+                Price.IsTaxable = (i = 0)
+                Price.DBNew()
+                Dim ip As InventoryProduct = New InventoryProductList().NewInventoryProduct
+                ip.ProductID = p.ProductID
+                ip.InventoryID = Location.EntityID
+                ip.Vendor1ID = Vendor.EntityID
+                ip.IsOnsiteItem = True
+                ip.IsQtyTracked = True
+                ip.DBNew()
+                Dim vp As VendorProduct = New VendorProductList().NewVendorProduct
+                vp.ProductID = p.ProductID
+                vp.EntityID = Vendor.EntityID
+                vp.PurchaseName = p.ShortDescription
+                vp.SalePiecesPerUnit = 12
+                vp.VendorPrice = 600
+                vp.IsActive = True
+                vp.DBNew()
+            Next
+            ' The site's products and prices, as the program reloads them when their screens close.
+            Globals.GlobalSettings.LoadSiteProducts()
+            Globals.GlobalSettings.LoadCustomerSites()
+        End Sub
+
+        ''' <summary>The product's stock at the location, as the inventory screens count it.</summary>
+        Public Function OnHand(ByVal p As Product) As Integer
+            Dim Accounts As New AccountList
+            Accounts.DBFindInventoryAccounts(True, 0, Location.EntityID)
+            Return p.GetQtyOnHand(Accounts, Location, Now.AddMinutes(1))
+        End Function
+    End Class
+
+    Friend Shared Sub CloseScreens(ByVal Window As ScreenEntries)
+        While Window.MainForm.DisplayStack.IsDisplayActive
+            Window.MainForm.DisplayStack.CloseScreen()
+        End While
+    End Sub
+
+    Friend Shared Sub ClickItem(ByVal Window As ScreenEntries, ByVal Key As String)
+        ScreenEntries.ClickItem(Window.MainForm, MainWindowTests.Find(Of Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar)(Window.MainForm, "UltraExplorerBar1"), Key)
+    End Sub
+
+    ''' <summary>
+    ''' On a site selling onsite stock: a purchase order written and received raises the stock on
+    ''' hand; two residents' orders entered on Edit Orders, the first posted as it is saved, the
+    ''' second by Post, each become an invoice that bills the resident the total with tax, marks
+    ''' the order's lines posted and takes the units out of stock; a credited line pays the
+    ''' resident back; Orders › Reports shows each invoice's lines.
+    ''' </summary>
+    <Fact>
+    Public Sub StockIsBoughtReceivedAndSoldToResidentsWhoseOrdersArePostedAndCredited()
+        Dim Options As UserOptions = Globals.GlobalSettings.UserOptions
+        Dim SaleEntityID As Long = Options.DefaultSaleEntityID, OnsiteCustomerID As Long = Options.OnsiteCustomerID
+        Options.EnableOnsiteInventory = True
+        Options.CommissaryPostingPrompt = True
+        Dim Goods As New Stock({250, 125}, 0.08)
+        Dim Buyers As FinancialEntity() = {OpenSite.OpenEntity("CYA" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 2000),
+                                           OpenSite.OpenEntity("CYB" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 2000)}
+        Dim Window As New ScreenEntries
+        Dim Shown As New List(Of String)
+        Dim PostNow As Boolean
+        Try
+            Window.OnDialog = Function(f As Form)
+                                  Shown.Add(MessageOf(f))
+                                  If Not MessageOf(f).Contains("Post this order") Then Return False
+                                  ' Saving an order asks whether to post it now.
+                                  f.Controls.Cast(Of Control).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = If(PostNow, "Yes", "No")).PerformClick()
+                                  Return True
+                              End Function
+            ' Inventory › Purchase: the vendor's products listed, 2 units (of 12) of each bought.
+            Window.Watch(Sub()
+                             ClickItem(Window, "INVPurchase")
+                             Dim Purchase As Control = Window.TopScreen()
+                             Dim Vendors As Infragistics.Win.UltraWinEditors.UltraComboEditor = MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(Purchase, "cmbVendors")
+                             Vendors.SelectedIndex = Enumerable.Range(0, Vendors.Items.Count).First(Function(i) CType(Vendors.Items(i).DataValue, FinancialEntity).EntityID = Goods.Vendor.EntityID)
+                             Handle(Purchase, "timLoadProducts_Tick")
+                             For Each r As UltraGridRow In Rows(Purchase, "gridPO")
+                                 r.Cells("QtyPurchase").Value = 2
+                             Next
+                             Handle(Purchase, "cmdSave_Click")
+                         End Sub)
+            ' Inventory › Receive: the vendor's order opened from the list, all it ordered received.
+            Dim Stocked As Integer() = Goods.Products.Select(Function(p) Goods.OnHand(p) + 24).ToArray
+            Dim Received As List(Of String) = Nothing
+            Window.Watch(Sub()
+                             ClickItem(Window, "INVReceive")
+                             Dim Orders As Control = Window.TopScreen()
+                             Rows(Orders, "gridPOS").Last(Function(r) CInt(r.Cells("PrimaryEntityID").Value) = Goods.Vendor.EntityID).Selected = True
+                             Handle(Orders, "gridPriceLists_DoubleClick")
+                             Dim Receive As Control = Window.TopScreen()
+                             Received = Rows(Receive, "gridPO").Select(Function(r) CStr(r.Cells("Code").Value)).ToList
+                             For Each r As UltraGridRow In Rows(Receive, "gridPO")
+                                 r.Cells("UnitsReceived").Value = 2
+                             Next
+                             Handle(Receive, "cmdSave_Click")
+                         End Sub)
+            Assert.Equal(Goods.Products.Select(Function(p) CStr(p.OrderCode)), Received)
+            Assert.Equal(Stocked, Goods.Products.Select(Function(p) Goods.OnHand(p)))
+            CloseScreens(Window)
+
+            ' Orders › Edit Orders: each resident picked and his lines entered by code and
+            ' quantity; saved, the first is posted at once, the second by Post.
+            Dim Lines As Integer()() = {New Integer() {2, 1}, New Integer() {1, 0}}
+            Window.Watch(Sub()
+                             ClickItem(Window, "Edit Orders")
+                             Dim Screen As ucResidentOrders = DirectCast(Window.TopScreen(), ucResidentOrders)
+                             For b As Integer = 0 To 1
+                                 Screen.GetType.GetMethod("UcAccountFind1_ResidentSelected", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Screen, {Buyers(b), True})
+                                 Dim Orders As ucOrders = DirectCast(Window.TopScreen(), ucOrders)
+                                 For i As Integer = 0 To 1
+                                     If Lines(b)(i) = 0 Then Continue For
+                                     MainWindowTests.Find(Of ucIntegerEdit)(Orders, "nmCode").Value = Goods.Products(i).OrderCode
+                                     Handle(Orders, "nmCode_KeyPress", New KeyPressEventArgs(ChrW(13)))
+                                     MainWindowTests.Find(Of ucIntegerEdit)(Orders, "nmQty").Value = Lines(b)(i)
+                                     Handle(Orders, "nmQty_KeyPress", New KeyPressEventArgs(ChrW(13)))
+                                 Next
+                                 PostNow = (b = 0)
+                                 Handle(Orders, "cmdSave_Click")
+                             Next
+                             Handle(Screen, "cmdSend_Click")
+                         End Sub)
+            Assert.Equal(2, Shown.Count)
+            Dim Sales As Invoice() = Buyers.Select(Function(b) SalesOf(b).Single()).ToArray
+            Assert.NotEqual(Sales(0).InvoiceID, Sales(1).InvoiceID)
+            ' 2 soaps at 2.50 taxed 8 % and a comb at 1.25; a soap.
+            Assert.Equal({665, 270}, Sales.Select(Function(i) CInt(i.TotalAmount)))
+            Assert.Equal({2000L - 665, 2000L - 270}, Buyers.Select(Function(b) CLng(b.GetPrimaryAccountBalance)))
+            Dim Posted As New PreorderList
+            Posted.DBFind(PreorderList.DBFindEnum.AllPostedPreordersBeforeThisDate, Now.AddDays(1))
+            Assert.Equal({3, 1}, Buyers.Select(Function(b) Posted.Cast(Of Preorder).Where(Function(l) l.OrderEntityID = b.EntityID).Sum(Function(l) l.Quantity)))
+            Assert.Equal({Stocked(0) - 3, Stocked(1) - 1}, Goods.Products.Select(Function(p) Goods.OnHand(p)))
+            CloseScreens(Window)
+
+            ' Orders › Credit Orders: one soap of the first resident's order credited, and posted.
+            Window.Watch(Sub()
+                             ClickItem(Window, "Credit Orders")
+                             Dim Screen As ucResidentOrders = DirectCast(Window.TopScreen(), ucResidentOrders)
+                             Screen.GetType.GetMethod("UcAccountFind1_ResidentSelected", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Screen, {Buyers(0), True})
+                             Dim Credit As Control = Window.TopScreen()
+                             Rows(Credit, "gridTransactions").Single(Function(r) CInt(r.Cells("ProductID").Value) = Goods.Products(0).ProductID).Cells("QtyPendingCredit").Value = 1
+                             Handle(Credit, "cmdSave_Click")
+                             Handle(Screen, "cmdSend_Click")
+                         End Sub)
+            Assert.Equal(2000L - 665 + 270, CLng(Buyers(0).GetPrimaryAccountBalance))
+            CloseScreens(Window)
+
+            ' Orders › Reports: each sale viewed with its residents' lines.
+            Dim Texts As New List(Of String)
+            For Each Sale As Invoice In Sales
+                Window.Watch(Sub() ClickItem(Window, "Invoice Reports"))
+                Dim Reports As Control = Window.TopScreen()
+                Dim Choices As Infragistics.Win.UltraWinEditors.UltraComboEditor = MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(Reports, "cmbInvoices")
+                Choices.SelectedIndex = Enumerable.Range(0, Choices.Items.Count).First(Function(i) CLng(Choices.Items(i).DataValue) = Sale.InvoiceID)
+                For Each Box As CheckBox In ReportScreenViewTests.Boxes(Reports)
+                    Box.Checked = Box.Name = "chkResidentDetails"
+                Next
+                Window.Watch(Sub() MainWindowTests.Find(Of Button)(Reports, "cmdView").PerformClick())
+                Texts.Add(String.Join(" ", MainWindowTests.Find(Of GrapeCity.ActiveReports.Viewer.Win.Viewer)(Window.TopScreen(), "Viewer1").Document.Pages.Select(Function(Page) Page.GetText())))
+                CloseScreens(Window)
+            Next
+            For b As Integer = 0 To 1
+                Assert.Contains(Buyers(b).Name, Texts(b))
+                Assert.Contains(modMisc.MoneyFormat(Sales(b).TotalAmount), Texts(b))
+                Assert.Contains(Goods.Products(0).ShortDescription, Texts(b))
+            Next
+            Assert.Contains(Goods.Products(1).ShortDescription, Texts(0))
+            Assert.DoesNotContain(Goods.Products(1).ShortDescription, Texts(1))
+            Assert.Equal(2, Shown.Count)
+        Finally
+            CloseScreens(Window)
+            Window.Close()
+            Options.DefaultSaleEntityID = SaleEntityID
+            Options.OnsiteCustomerID = OnsiteCustomerID
+            Options.EnableOnsiteInventory = False
+            Options.CommissaryPostingPrompt = False
+            Globals.GlobalSettings.LoadCustomerSites()
+        End Try
+    End Sub
+
+    ''' <summary>The resident's sales invoices (credits left out).</summary>
+    Friend Shared Function SalesOf(ByVal Resident As FinancialEntity) As IEnumerable(Of Invoice)
+        Dim Invoices As New InvoiceList
+        Invoices.DBFind(InvoiceList.DBFindEnum.OrdersWithEntity, Resident.EntityID)
+        Return Invoices.Cast(Of Invoice).Where(Function(i) Not i.IsCredit).ToList
+    End Function
+
+End Class
