@@ -149,6 +149,13 @@ Public Class TFProductIO
 		If GroupCode.Length > 0 Then P.AssignGroupCode(GroupCode)
 
 		If IsNewProduct Then P.DBNew() Else P.DBUpdate()
+		' A new product is stocked at the import's inventory, as the Products screen stocks it.
+		If IsNewProduct Then
+			Dim Stocked As InventoryProduct = New InventoryProductList().NewInventoryProduct
+			Stocked.InventoryID = Inventory.InventoryID
+			Stocked.ProductID = P.ProductID
+			Stocked.DBNew()
+		End If
 		Return ""
 	End Function
 

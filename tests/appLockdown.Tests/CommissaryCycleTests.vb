@@ -1,3 +1,4 @@
+Imports System.IO
 Imports System.Reflection
 Imports Infragistics.Win.UltraWinGrid
 
@@ -55,11 +56,7 @@ Public Class CommissaryCycleTests
             Vendor.EntityGroup = FinancialEntity.EntityGroupEnum.Vendor
             Vendor.IsActive = True
             Vendor.OpenEntity(Globals.GlobalSettings.Database, 0L, Transaction.AddTypeEnum.Normal, "", False, Now, Now, "", 0L, 0L, False)
-            ' Codes the site has not used, within the order entry's code range.
-            Dim Code As Integer = 8100
-            While Enumerable.Range(Code, Prices.Length).Any(Function(c) Globals.GlobalSettings.SiteProducts.Find(ProductList.FindEnum.ByOrderCode, c) IsNot Nothing)
-                Code += Prices.Length
-            End While
+            Dim Code As Integer = FreeCode(Prices.Length)
             For i As Integer = 0 To Prices.Length - 1
                 Dim p As Product = New ProductList().NewProduct
                 p.OrderCode = Code + i
@@ -256,6 +253,58 @@ Public Class CommissaryCycleTests
         Dim Invoices As New InvoiceList
         Invoices.DBFind(InvoiceList.DBFindEnum.OrdersWithEntity, Resident.EntityID)
         Return Invoices.Cast(Of Invoice).Where(Function(i) Not i.IsCredit).ToList
+    End Function
+
+    ''' <summary>
+    ''' Program › Import/Export: a product imported from the site's product file is stocked at the
+    ''' first inventory location, so Import Inventory Products then sets its bin locations there.
+    ''' </summary>
+    <Fact>
+    Public Sub AnImportedProductTakesItsBinLocationsFromTheInventoryProductImport()
+        Dim Code As Integer = FreeCode(1)
+        Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 5).ToUpper
+        Dim Location As FinancialEntity = Globals.GlobalSettings.InventoryLocations(0)
+        Dim Folder As String = Globals.GlobalSettings.StationConfig.SiteFolder
+        Directory.CreateDirectory(Folder)
+        File.WriteAllText(Path.Combine(Folder, "menu.txt"), Code & "||1.00|1.50|0|IMPORTED " & Tag & "|1" & vbCrLf)
+        Dim Bins As String = Path.Combine(Path.GetTempPath(), "bins" & Tag & ".txt")
+        File.WriteAllText(Bins, Location.Name & ";" & Code & ";A1;B2;C3;D4" & vbCrLf)
+        Globals.GlobalSettings.UserOptions.UseSecureFileDialog = True
+        Dim Window As New ScreenEntries
+        Dim Shown As New List(Of String)
+        Try
+            Window.OnDialog = Function(f As Form)
+                                  Shown.Add(MessageOf(f))
+                                  If Not TypeOf f Is frmSecureFileExplorer Then Return False
+                                  DirectCast(f, frmSecureFileExplorer).SelectedPath = Bins
+                                  f.DialogResult = DialogResult.OK
+                                  Return True
+                              End Function
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Import Products"))
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Import Inventory Products"))
+        Finally
+            Globals.GlobalSettings.UserOptions.UseSecureFileDialog = False
+            Window.Close()
+            File.Delete(Bins)
+        End Try
+        Assert.Equal("MessageBoxForm: [Import Complete]", Shown.Last)
+        Dim Products As New ProductList
+        Products.DBFind(True, ProductList.DBFindEnum.ByOrderCode, Code)
+        Assert.Equal({"IMPORTED " & Tag, "150"}, {Products(0).ShortDescription, CStr(Products(0).SalePrice)})
+        Dim Stocked As New InventoryProductList
+        Stocked.DBFind(True, InventoryProductList.MultiParameterDBFindEnum.ByInventoryAndProductIDs, Location.EntityID, Products(0).ProductID)
+        Assert.Equal({"A1", "B2", "C3", "D4"}, {Stocked(0).BinLocation1, Stocked(0).BinLocation2, Stocked(0).BinLocation3, Stocked(0).BinLocation4})
+    End Sub
+
+    ''' <summary>The first of Count order codes the site has not used, within the order entry's code range.</summary>
+    Friend Shared Function FreeCode(ByVal Count As Integer) As Integer
+        Dim Used As New ProductList
+        Used.DBFind(True, ProductList.DBFindEnum.AllProducts, 0)
+        Dim Code As Integer = 8100
+        While Enumerable.Range(Code, Count).Any(Function(c) Used.Find(ProductList.FindEnum.ByOrderCode, c) IsNot Nothing)
+            Code += Count
+        End While
+        Return Code
     End Function
 
 End Class
