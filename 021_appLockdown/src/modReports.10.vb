@@ -1070,9 +1070,9 @@ Partial Module modReports
     End Sub
 
     ''' <summary>The products of a list type at one inventory location with what the vendor sells them for.</summary>
-    Public Sub RunProductVendorsReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal List As InventoryListType, ByVal Sort As InventorySortOrder, ByVal Vendor As FinancialEntity, ByVal InventoryEntityID As Integer)
+    Public Sub RunProductVendorsReport(ByVal Destination As modPrinting.ViewPrintEnum, ByVal List As InventoryListType, ByVal Sort As InventorySortOrder, ByVal Vendor As FinancialEntity, ByVal InventoryLocation As FinancialEntity)
         Dim Locations As FinancialEntityList = InventoryLocationsAll()
-        Locations.ActivateFilter("EntityID = " & InventoryEntityID, "", DataViewRowState.CurrentRows)
+        Locations.ActivateFilter("EntityID = " & InventoryLocation.EntityID, "", DataViewRowState.CurrentRows)
         Dim Report As New rptINVVendorPriceCompare With {.Vendor1 = Vendor}
         If Locations.Count > 0 Then Report.Inventory = Locations(0)
         Report.Products = GetInventoryProductList(List, Sort, Locations)

@@ -35,9 +35,12 @@ Public Class CommissaryCycleTests
     ''' sold by the vendor.
     ''' </summary>
     Friend Class Stock
+        Implements IDisposable
         Public Vendor As FinancialEntity
         Public Location As FinancialEntity
         Public Products As New List(Of Product)
+        Private ReadOnly _SaleEntityID As Long = Globals.GlobalSettings.UserOptions.DefaultSaleEntityID
+        Private ReadOnly _OnsiteCustomerID As Long = Globals.GlobalSettings.UserOptions.OnsiteCustomerID
 
         Public Sub New(ByVal Prices As Integer(), ByVal TaxRate As Double)
             ProductOrderScreenTests.SetUpCommissary()
@@ -93,6 +96,13 @@ Public Class CommissaryCycleTests
             Globals.GlobalSettings.LoadCustomerSites()
         End Sub
 
+        ''' <summary>The site's own commissary fund and store again.</summary>
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Globals.GlobalSettings.UserOptions.DefaultSaleEntityID = _SaleEntityID
+            Globals.GlobalSettings.UserOptions.OnsiteCustomerID = _OnsiteCustomerID
+            Globals.GlobalSettings.LoadCustomerSites()
+        End Sub
+
         ''' <summary>The product's stock at the location, as the inventory screens count it.</summary>
         Public Function OnHand(ByVal p As Product) As Integer
             Dim Accounts As New AccountList
@@ -121,7 +131,6 @@ Public Class CommissaryCycleTests
     <Fact>
     Public Sub StockIsBoughtReceivedAndSoldToResidentsWhoseOrdersArePostedAndCredited()
         Dim Options As UserOptions = Globals.GlobalSettings.UserOptions
-        Dim SaleEntityID As Long = Options.DefaultSaleEntityID, OnsiteCustomerID As Long = Options.OnsiteCustomerID
         Options.EnableOnsiteInventory = True
         Options.CommissaryPostingPrompt = True
         Dim Goods As New Stock({250, 125}, 0.08)
@@ -240,11 +249,9 @@ Public Class CommissaryCycleTests
         Finally
             CloseScreens(Window)
             Window.Close()
-            Options.DefaultSaleEntityID = SaleEntityID
-            Options.OnsiteCustomerID = OnsiteCustomerID
+            Goods.Dispose()
             Options.EnableOnsiteInventory = False
             Options.CommissaryPostingPrompt = False
-            Globals.GlobalSettings.LoadCustomerSites()
         End Try
     End Sub
 
@@ -294,6 +301,47 @@ Public Class CommissaryCycleTests
         Dim Stocked As New InventoryProductList
         Stocked.DBFind(True, InventoryProductList.MultiParameterDBFindEnum.ByInventoryAndProductIDs, Location.EntityID, Products(0).ProductID)
         Assert.Equal({"A1", "B2", "C3", "D4"}, {Stocked(0).BinLocation1, Stocked(0).BinLocation2, Stocked(0).BinLocation3, Stocked(0).BinLocation4})
+    End Sub
+
+    ''' <summary>
+    ''' Inventory › Vendor Purchase Guide: the vendor chosen and viewed, its report lists the
+    ''' products it sells at the location with its price.
+    ''' </summary>
+    <Fact>
+    Public Sub TheVendorPurchaseGuideListsTheVendorsProductsAtTheLocation()
+        Using Goods As New Stock({250, 125}, 0)
+            Dim Window As New ScreenEntries
+            Dim Shown As New List(Of String)
+            Dim Text As String = ""
+            Try
+                Window.OnDialog = Function(f As Form)
+                                      Shown.Add(MessageOf(f))
+                                      If Not TypeOf f Is frmINVVendorCompareReport Then Return False
+                                      Dim Vendors As Infragistics.Win.UltraWinEditors.UltraComboEditor = MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(f, "cmbVendor1")
+                                      Vendors.SelectedIndex = Enumerable.Range(1, Vendors.Items.Count - 1).First(Function(i) CType(Vendors.Items(i).DataValue, FinancialEntity).EntityID = Goods.Vendor.EntityID)
+                                      Dim Locations As Infragistics.Win.UltraWinEditors.UltraComboEditor = MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(f, "cmbInventoryLocations")
+                                      Locations.SelectedIndex = Enumerable.Range(0, Locations.Items.Count).First(Function(i) CType(Locations.Items(i).DataValue, FinancialEntity).EntityID = Goods.Location.EntityID)
+                                      Try
+                                          Handle(f, "cmdView_Click")
+                                      Catch ex As Exception
+                                          Shown.Add(ex.Message)
+                                          f.Close()
+                                      End Try
+                                      Return True
+                                  End Function
+                Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Vendor Purchase Guide"))
+                Text = String.Join(" ", MainWindowTests.Find(Of GrapeCity.ActiveReports.Viewer.Win.Viewer)(Window.TopScreen(), "Viewer1").Document.Pages.Select(Function(Page) Page.GetText()))
+            Finally
+                CloseScreens(Window)
+                Window.Close()
+            End Try
+            Assert.Equal({"frmINVVendorCompareReport"}, Shown.Select(Function(d) d.Split(":"c)(0)))
+            Assert.Contains(Goods.Vendor.DisplayName, Text)
+            For Each p As Product In Goods.Products
+                ' 6.00 a unit of 12, the main vendor's price a piece.
+                Assert.Matches(p.OrderCode & " +" & p.ShortDescription & " +" & System.Text.RegularExpressions.Regex.Escape(modMisc.MoneyFormatShort(50)) & " " & ChrW(171), Text)
+            Next
+        End Using
     End Sub
 
     ''' <summary>The first of Count order codes the site has not used, within the order entry's code range.</summary>
