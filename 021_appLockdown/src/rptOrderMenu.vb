@@ -238,7 +238,7 @@ Public Class rptOrderMenu
                 lblProduct.Text = ProductDescription
                 If _ProductPrices IsNot Nothing Then
                     Dim Price As ProductPrice = _ProductPrices.Find(ProductPriceList.FindEnum.ByProductID, _Product.ProductID)
-                    If Price IsNot Nothing And Price.IsActive And Resident IsNot Nothing Then
+                    If Price IsNot Nothing AndAlso Price.IsActive And Resident IsNot Nothing Then
                         Dim qr As New SetQuantityResponse
                         _RestrictionCheck.Check(_Product, Price, 1, qr, 0, 0, ProductPrice.CostTypeEnum.Resident)
                         ' The check is for a quantity of 1. Both ErrorCode and CanOrder still show
@@ -253,9 +253,9 @@ Public Class rptOrderMenu
                         End If
 
                     Else
-                        ' This path covers an unlisted price or no resident. Inactive products or
-                        ' prices are hidden here.
-                        If Not _Product.IsActive OrElse (Price IsNot Nothing AndAlso Not Price.IsActive) Then
+                        ' This path covers an unlisted price or no resident. Inactive products,
+                        ' unlisted or inactive prices are hidden here.
+                        If Not _Product.IsActive OrElse Price Is Nothing OrElse Not Price.IsActive Then
                             Detail.Visible = False
                         Else
                             lblPrice.Text = MoneyFormatShort(Price.ResidentPrice)

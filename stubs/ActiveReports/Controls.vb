@@ -121,7 +121,22 @@ Namespace GrapeCity.ActiveReports.SectionReportModel
         Public Property HyperLink As String
         Public Property ForeColor As Color = Color.Empty
         Public Property BackColor As Color = Color.Transparent
+        Private _font As Font, _styleFont As Font, _fontStyle As String
+        ''' <summary>The font set; else, as the engine makes it, the font the style describes.</summary>
         Public Property Font As Font
+            Get
+                If _font IsNot Nothing Then Return _font
+                If _styleFont Is Nothing OrElse _fontStyle <> Style Then
+                    Dim s = PageItem.FromStyle(Style, Nothing)
+                    _styleFont = New Font(s.FontName, s.FontSize, If(s.Bold, FontStyle.Bold, FontStyle.Regular) Or If(s.Italic, FontStyle.Italic, FontStyle.Regular))
+                    _fontStyle = Style
+                End If
+                Return _styleFont
+            End Get
+            Set(value As Font)
+                _font = value
+            End Set
+        End Property
         Public Property Alignment As TextAlignment = TextAlignment.Default
         Public Property MultiLine As Boolean = True
         Public Property ShrinkToFit As Boolean
@@ -168,7 +183,7 @@ Namespace GrapeCity.ActiveReports.SectionReportModel
         Friend Overrides Function Render(x As Single, y As Single) As IEnumerable(Of PageItem)
             Dim items As New List(Of PageItem)
             Dim r = Bounds(x, y)
-            Dim item = PageItem.FromStyle(Style, Font)
+            Dim item = PageItem.FromStyle(Style, _font)
             item.Kind = PageItemKind.Text
             item.ControlName = Name
             item.Bounds = r

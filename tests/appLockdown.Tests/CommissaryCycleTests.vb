@@ -65,16 +65,19 @@ Public Class CommissaryCycleTests
                 p.OrderCode = Code + i
                 p.ShortDescription = {"SOAP ", "COMB ", "PEN "}(i) & Tag
                 p.IsActive = True
-                p.GroupID = Globals.GlobalSettings.SiteProductGroups(0).GroupID
+                p.GroupID = Globals.GlobalSettings.SiteProductGroups.Cast(Of ProductGroup).First(Function(g) g.MinItemCode <= p.OrderCode AndAlso p.OrderCode <= g.MaxItemCode).GroupID
                 p.DBNew()
                 Products.Add(p)
-                Dim Price As New ProductPrice
-                Price.PriceListID = PriceListID
-                Price.ProductID = p.ProductID
-                Price.ResidentPrice = Prices(i)
-                Price.IsActive = True
-                Price.IsTaxable = (i = 0)
-                Price.DBNew()
+                ' A price of 0: not on the store's list.
+                If Prices(i) > 0 Then
+                    Dim Price As New ProductPrice
+                    Price.PriceListID = PriceListID
+                    Price.ProductID = p.ProductID
+                    Price.ResidentPrice = Prices(i)
+                    Price.IsActive = True
+                    Price.IsTaxable = (i = 0)
+                    Price.DBNew()
+                End If
                 Dim ip As InventoryProduct = New InventoryProductList().NewInventoryProduct
                 ip.ProductID = p.ProductID
                 ip.InventoryID = Location.EntityID
@@ -344,11 +347,43 @@ Public Class CommissaryCycleTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Orders › Menus › View: the order menu lists the products by code with their prices on the
+    ''' store's price list, and not a product the list does not price.
+    ''' </summary>
+    <Fact>
+    Public Sub TheOrderMenuListsTheProductsAtTheStoresPrices()
+        Using Goods As New Stock({250, 125, 0}, 0)
+            Dim Window As New ScreenEntries
+            Dim Shown As New List(Of String)
+            Dim Text As String = ""
+            Try
+                Window.OnDialog = Function(f As Form)
+                                      Shown.Add(MessageOf(f))
+                                      Return False
+                                  End Function
+                Window.Watch(Sub()
+                                 ClickItem(Window, "Menus")
+                                 Handle(Window.TopScreen(), "cmdView_Click")
+                             End Sub)
+                Text = String.Join(" ", MainWindowTests.Find(Of GrapeCity.ActiveReports.Viewer.Win.Viewer)(Window.TopScreen(), "Viewer1").Document.Pages.Select(Function(Page) Page.GetText()))
+            Finally
+                CloseScreens(Window)
+                Window.Close()
+            End Try
+            Assert.True(Shown.Count = 0, String.Join(vbLf, Shown))
+            For i As Integer = 0 To 1
+                Assert.Matches(Goods.Products(i).OrderCode & " +" & Goods.Products(i).ShortDescription & " +" & System.Text.RegularExpressions.Regex.Escape(modMisc.MoneyFormatShort({250, 125}(i))), Text)
+            Next
+            Assert.DoesNotContain(Goods.Products(2).ShortDescription, Text)
+        End Using
+    End Sub
+
     ''' <summary>The first of Count order codes the site has not used, within the order entry's code range.</summary>
     Friend Shared Function FreeCode(ByVal Count As Integer) As Integer
         Dim Used As New ProductList
         Used.DBFind(True, ProductList.DBFindEnum.AllProducts, 0)
-        Dim Code As Integer = 8100
+        Dim Code As Integer = 2100
         While Enumerable.Range(Code, Count).Any(Function(c) Used.Find(ProductList.FindEnum.ByOrderCode, c) IsNot Nothing)
             Code += Count
         End While
