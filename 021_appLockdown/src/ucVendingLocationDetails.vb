@@ -198,6 +198,8 @@ Public Class ucVendingLocationDetails
     ' IDs. For a new location the detail list is empty.
     Dim ProdWhereClause As String = VendLocDetailList.BuildList(libLockdown.VendingLocationDetailList.BuildListEnum.Products)
     _ProductList.DBFind(True, libLockdown.ProductList.DBFindEnum.ProductIDList, ProdWhereClause)
+    ' With the site's active products, which AddLocation finds a typed code among.
+    _ProductList.DBFind(False, libLockdown.ProductList.DBFindEnum.AllActiveProducts, "0")
     SeedVendLocList(VendLocDetailList)
     BindVendingLocationDetails(_VendLocations)
   End Sub

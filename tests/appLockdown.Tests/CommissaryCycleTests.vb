@@ -379,6 +379,59 @@ Public Class CommissaryCycleTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Vending Machines › Edit Locations: a new location named, a product typed by its code into
+    ''' slot A1 and saved: the location keeps the product in that slot.
+    ''' </summary>
+    <Fact>
+    Public Sub AVendingLocationKeepsTheProductTypedIntoASlot()
+        Using Goods As New Stock({250}, 0)
+            Dim Name As String = "Hall " & Guid.NewGuid.ToString("N").Substring(0, 5)
+            Dim Window As New ScreenEntries
+            Dim Shown As New List(Of String), Handled As New List(Of Form)
+            Try
+                Window.OnDialog = Function(f As Form)
+                                      ' The edit dialog is worked once its Load has the new location's name.
+                                      If Handled.Contains(f) OrElse (TypeOf f Is frmVendingLocationEdit AndAlso DirectCast(f, frmVendingLocationEdit).VendingLoc Is Nothing) Then Return True
+                                      Handled.Add(f)
+                                      Shown.Add(MessageOf(f))
+                                      Try
+                                          If TypeOf f Is frmVendingLocationList Then
+                                              Handle(MainWindowTests.Find(Of ucVendingLocationLIst)(f, "UcVendingLocationLIst1"), "lblAdd_Click")
+                                              f.Close()
+                                          ElseIf TypeOf f Is frmGetInfo Then
+                                              MainWindowTests.Find(Of Control)(f, "txtData").Text = Name
+                                              Handle(f, "cmdOK_Click")
+                                          ElseIf TypeOf f Is frmVendingLocationEdit Then
+                                              ' The code typed and Enter, the slot typed and Enter; saved.
+                                              MainWindowTests.Find(Of ucIntegerEdit)(f, "nmCode").Text = CStr(Goods.Products(0).OrderCode)
+                                              Handle(f, "nmCode_KeyPress", New KeyPressEventArgs(ChrW(13)))
+                                              MainWindowTests.Find(Of Control)(f, "txtVendNumValue").Text = "a1"
+                                              Handle(f, "txtRowValue_KeyPress", New KeyPressEventArgs(ChrW(13)))
+                                              Handle(f, "cmdOK_Click")
+                                          Else
+                                              Return False
+                                          End If
+                                      Catch ex As Exception
+                                          Shown.Add(ex.ToString)
+                                          f.Close()
+                                      End Try
+                                      Return True
+                                  End Function
+                Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "EditVendLocations"))
+            Finally
+                Window.Close()
+            End Try
+            Assert.Equal({"frmVendingLocationList", "frmGetInfo", "frmVendingLocationEdit"}, Shown.Select(Function(d) d.Split(":"c)(0)))
+            Dim Locations As New VendingLocationList
+            Locations.DBFind(True, VendingLocationList.DBFindEnum.All, 0)
+            Dim Hall As VendingLocation = Locations.Cast(Of VendingLocation).Single(Function(l) l.LocationName = Name)
+            Dim Slots As New VendingLocationDetailList
+            Slots.DBFind(True, VendingLocationDetailList.DBFindEnum.ByVendingLocationID, Hall.VendingLocationID)
+            Assert.Equal({Goods.Products(0).ProductID & " A1"}, Slots.Cast(Of VendingLocationDetail).Select(Function(d) d.ProductID & " " & d.VendingRow & d.VendingColumn))
+        End Using
+    End Sub
+
     ''' <summary>The first of Count order codes the site has not used, within the order entry's code range.</summary>
     Friend Shared Function FreeCode(ByVal Count As Integer) As Integer
         Dim Used As New ProductList
