@@ -129,7 +129,8 @@ Public Class CommissaryCycleTests
     ''' hand; two residents' orders entered on Edit Orders, the first posted as it is saved, the
     ''' second by Post, each become an invoice that bills the resident the total with tax, marks
     ''' the order's lines posted and takes the units out of stock; a credited line pays the
-    ''' resident back; Orders › Reports shows each invoice's lines.
+    ''' resident back; Orders › Reports shows each invoice's lines, and Mass Credit offers the
+    ''' invoice.
     ''' </summary>
     <Fact>
     Public Sub StockIsBoughtReceivedAndSoldToResidentsWhoseOrdersArePostedAndCredited()
@@ -248,6 +249,17 @@ Public Class CommissaryCycleTests
             Next
             Assert.Contains(Goods.Products(1).ShortDescription, Texts(0))
             Assert.DoesNotContain(Goods.Products(1).ShortDescription, Texts(1))
+            ' Orders › Mass Credit offers the invoice posted by Post (the finalized one).
+            Dim Offered As New List(Of Long)
+            Window.OnDialog = Function(f As Form)
+                                  If Not TypeOf f Is frmMassCredit Then Return False
+                                  Dim Choices As Infragistics.Win.UltraWinEditors.UltraComboEditor = MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(f, "cmbInvoices")
+                                  Offered.AddRange(Enumerable.Range(0, Choices.Items.Count).Select(Function(i) CLng(Choices.Items(i).DataValue)))
+                                  f.Close()
+                                  Return True
+                              End Function
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Mass Credit"))
+            Assert.Contains(Sales(1).InvoiceID, Offered)
             Assert.Equal(2, Shown.Count)
         Finally
             CloseScreens(Window)
