@@ -279,6 +279,9 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             End Get
             Set(value As AutoFitStyle)
                 _grid.AutoSizeColumnsMode = If(value = AutoFitStyle.ResizeAllColumns, DataGridViewAutoSizeColumnsMode.Fill, DataGridViewAutoSizeColumnsMode.None)
+                ' Columns resized to the grid's width scroll only up and down (a horizontal bar that
+                ' came with the vertical one, and went with it, repainted the grid without end).
+                If value = AutoFitStyle.ResizeAllColumns Then _grid.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
             End Set
         End Property
         Public Property Scrollbars As Scrollbars

@@ -163,6 +163,10 @@ Public Class CommissaryCycleTests
                              Next
                              Handle(Purchase, "cmdSave_Click")
                          End Sub)
+            ' The order prints as it is saved; Mono's printing fails, in a popup (README).
+            For Each Popup As frmMsgPopup In Application.OpenForms.OfType(Of frmMsgPopup).ToArray
+                Popup.Close()
+            Next
             ' Inventory › Receive: the vendor's order opened from the list, all it ordered received.
             Dim Stocked As Integer() = Goods.Products.Select(Function(p) Goods.OnHand(p) + 24).ToArray
             Dim Received As List(Of String) = Nothing
