@@ -279,6 +279,9 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             End Get
             Set(value As AutoFitStyle)
                 _grid.AutoSizeColumnsMode = If(value = AutoFitStyle.ResizeAllColumns, DataGridViewAutoSizeColumnsMode.Fill, DataGridViewAutoSizeColumnsMode.None)
+                ' Columns resized to the grid's width scroll only up and down (a horizontal bar that
+                ' came with the vertical one, and went with it, repainted the grid without end).
+                If value = AutoFitStyle.ResizeAllColumns Then _grid.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
             End Set
         End Property
         Public Property Scrollbars As Scrollbars
@@ -1743,9 +1746,16 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             Finally
                 _settingValue = False
             End Try
-            RaiseEvent AfterCellUpdate(Me, New CellEventArgs(cell))
+            ' As the grid's events, AfterCellUpdate does not fire again from within its handler.
+            If _inAfterCellUpdate Then Return
+            _inAfterCellUpdate = True
+            Try
+                RaiseEvent AfterCellUpdate(Me, New CellEventArgs(cell))
+            Finally
+                _inAfterCellUpdate = False
+            End Try
         End Sub
-        Private _settingValue As Boolean
+        Private _settingValue As Boolean, _inAfterCellUpdate As Boolean
 
         Friend Function CellAt(rowIndex As Integer, columnIndex As Integer) As UltraGridCell
             If rowIndex < 0 OrElse columnIndex < 0 OrElse rowIndex >= MyBase.Rows.Count Then Return Nothing
