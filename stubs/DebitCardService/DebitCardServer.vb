@@ -11,9 +11,8 @@
 ' Credentials are not checked.
 
 Public Class DebitCardServer
-    Implements IDisposable
+    Inherits SoapServer
 
-    Private Const SoapNs As String = "http://schemas.xmlsoap.org/soap/envelope/"
     Private Shared ReadOnly Types As XNamespace = "https://secure.alvoza.com/SecureService/DebitCards"
 
     Private Class Card
@@ -43,25 +42,12 @@ Public Class DebitCardServer
         Public ANI As String
     End Class
 
-    Private ReadOnly _Listener As New Net.HttpListener
     Private ReadOnly _Cards As New List(Of Card)
     Private ReadOnly _Loads As New List(Of Load)
-    Public ReadOnly Url As String
 
     ''' <summary>Port 0 takes a free port.</summary>
     Public Sub New(ByVal Port As Integer)
-        If Port = 0 Then
-            Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-            l.Start()
-            Port = CType(l.LocalEndpoint, Net.IPEndPoint).Port
-            l.Stop()
-        End If
-        _Listener.Prefixes.Add("http://127.0.0.1:" & Port & "/")
-        _Listener.Start()
-        Url = "http://127.0.0.1:" & Port & "/DebitCards.asmx"
-        Dim t As New Threading.Thread(AddressOf Listen)
-        t.IsBackground = True
-        t.Start()
+        MyBase.New(Port, "/DebitCards.asmx")
     End Sub
 
     ''' <summary>Cards the vendor issues to the site, held by nobody, by their numbers.</summary>
@@ -73,50 +59,13 @@ Public Class DebitCardServer
         End SyncLock
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        _Listener.Close()
-    End Sub
-
-    Private Sub Listen()
-        While _Listener.IsListening
-            Dim Context As Net.HttpListenerContext
-            Try
-                Context = _Listener.GetContext()
-            Catch ex As Exception
-                Exit Sub
-            End Try
-            Dim Answer As XElement
-            Dim Status As Integer = 200
-            Try
-                Dim Request As XDocument
-                Using r As New StreamReader(Context.Request.InputStream)
-                    Request = XDocument.Parse(r.ReadToEnd)
-                End Using
-                Dim Call1 As XElement = Request.Root.Elements.First(Function(e) e.Name.LocalName = "Body").Elements.First
-                SyncLock Me
-                    Answer = New XElement(Call1.Name.Namespace + (Call1.Name.LocalName & "Response"), Handle(Call1))
-                End SyncLock
-            Catch ex As Exception
-                Status = 500
-                Answer = New XElement(XName.Get("Fault", SoapNs), New XElement("faultcode", "soap:Server"), New XElement("faultstring", ex.Message))
-            End Try
-            Dim Envelope As New XElement(XName.Get("Envelope", SoapNs), New XAttribute(XNamespace.Xmlns + "soap", SoapNs), New XElement(XName.Get("Body", SoapNs), Answer))
-            Dim Bytes As Byte() = New Text.UTF8Encoding(False).GetBytes("<?xml version=""1.0"" encoding=""utf-8""?>" & Envelope.ToString(SaveOptions.DisableFormatting))
-            Context.Response.StatusCode = Status
-            Context.Response.ContentType = "text/xml; charset=utf-8"
-            Context.Response.ContentLength64 = Bytes.Length
-            Context.Response.OutputStream.Write(Bytes, 0, Bytes.Length)
-            Context.Response.Close()
-        End While
-    End Sub
-
     Private Shared Function Field(ByVal Record As XElement, ByVal Name As String) As String
         Dim e As XElement = Record.Elements.FirstOrDefault(Function(x) x.Name.LocalName = Name)
         Return If(e Is Nothing, "", e.Value)
     End Function
 
     ''' <summary>The result element of the call.</summary>
-    Private Function Handle(ByVal Call1 As XElement) As Object
+    Protected Overrides Function Handle(ByVal Call1 As XElement) As Object
         Dim Name As String = Call1.Name.LocalName
         Dim Result As XName = Call1.Name.Namespace + (Name & "Result")
         Dim c As Card

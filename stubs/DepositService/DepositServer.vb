@@ -8,30 +8,15 @@
 ' The wrapped request's namespace is answered in kind. Tokens and credentials are not checked.
 
 Public Class DepositServer
-    Implements IDisposable
+    Inherits SoapServer
 
-    Private Const SoapNs As String = "http://schemas.xmlsoap.org/soap/envelope/"
-
-    Private ReadOnly _Listener As New Net.HttpListener
     Private ReadOnly _Transactions As New List(Of XElement)
-    Public ReadOnly Url As String
     ''' <summary>Where each transaction kept is reported (the console of the started program).</summary>
     Public Log As TextWriter = TextWriter.Null
 
     ''' <summary>Port 0 takes a free port.</summary>
     Public Sub New(ByVal Port As Integer)
-        If Port = 0 Then
-            Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-            l.Start()
-            Port = CType(l.LocalEndpoint, Net.IPEndPoint).Port
-            l.Stop()
-        End If
-        _Listener.Prefixes.Add("http://127.0.0.1:" & Port & "/")
-        _Listener.Start()
-        Url = "http://127.0.0.1:" & Port & "/alvozakioskservice.asmx"
-        Dim t As New Threading.Thread(AddressOf Listen)
-        t.IsBackground = True
-        t.Start()
+        MyBase.New(Port, "/alvozakioskservice.asmx")
     End Sub
 
     ''' <summary>The transactions kept, each as the RemoteTransV2 elements sent.</summary>
@@ -40,43 +25,6 @@ Public Class DepositServer
             Return _Transactions.ToList
         End SyncLock
     End Function
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        _Listener.Close()
-    End Sub
-
-    Private Sub Listen()
-        While _Listener.IsListening
-            Dim Context As Net.HttpListenerContext
-            Try
-                Context = _Listener.GetContext()
-            Catch ex As Exception
-                Exit Sub
-            End Try
-            Dim Answer As XElement
-            Dim Status As Integer = 200
-            Try
-                Dim Request As XDocument
-                Using r As New StreamReader(Context.Request.InputStream)
-                    Request = XDocument.Parse(r.ReadToEnd)
-                End Using
-                Dim Call1 As XElement = Request.Root.Elements.First(Function(e) e.Name.LocalName = "Body").Elements.First
-                SyncLock Me
-                    Answer = New XElement(Call1.Name.Namespace + (Call1.Name.LocalName & "Response"), Handle(Call1))
-                End SyncLock
-            Catch ex As Exception
-                Status = 500
-                Answer = New XElement(XName.Get("Fault", SoapNs), New XElement("faultcode", "soap:Server"), New XElement("faultstring", ex.Message))
-            End Try
-            Dim Envelope As New XElement(XName.Get("Envelope", SoapNs), New XAttribute(XNamespace.Xmlns + "soap", SoapNs), New XElement(XName.Get("Body", SoapNs), Answer))
-            Dim Bytes As Byte() = New Text.UTF8Encoding(False).GetBytes("<?xml version=""1.0"" encoding=""utf-8""?>" & Envelope.ToString(SaveOptions.DisableFormatting))
-            Context.Response.StatusCode = Status
-            Context.Response.ContentType = "text/xml; charset=utf-8"
-            Context.Response.ContentLength64 = Bytes.Length
-            Context.Response.OutputStream.Write(Bytes, 0, Bytes.Length)
-            Context.Response.Close()
-        End While
-    End Sub
 
     Private Shared Function Field(ByVal Record As XElement, ByVal Name As String) As String
         Dim e As XElement = Record.Elements.FirstOrDefault(Function(x) x.Name.LocalName = Name)
@@ -88,7 +36,7 @@ Public Class DepositServer
     End Function
 
     ''' <summary>The result element of the call.</summary>
-    Private Function Handle(ByVal Call1 As XElement) As XElement
+    Protected Overrides Function Handle(ByVal Call1 As XElement) As Object
         Dim Result As XName = Call1.Name.Namespace + (Call1.Name.LocalName & "Result")
         Select Case Call1.Name.LocalName
             Case "SaveRemoteTransactionsV2"

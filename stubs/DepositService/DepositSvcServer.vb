@@ -12,34 +12,20 @@
 ' this stand-in has not opened is taken for one of them, clean unless it was held at the start.
 ' Tokens and credentials are not checked.
 
-Imports System.Net
-Imports System.Net.Security
-Imports System.Net.Sockets
-Imports System.Security.Cryptography.X509Certificates
 Imports System.ServiceModel.Channels
-Imports System.Text.RegularExpressions
 
 Public Class DepositSvcServer
-    Implements IDisposable
+    Inherits HttpsServer
 
     Private Shared ReadOnly Types As XNamespace = "http://schemas.datacontract.org/2004/07/WebDeposits"
 
-    Private ReadOnly _Listener As TcpListener
-    Private ReadOnly _Certificate As X509Certificate2
     Private ReadOnly _Encoder As MessageEncoder = New BinaryMessageEncodingBindingElement().CreateMessageEncoderFactory().Encoder
     Private ReadOnly _NoTrade As New List(Of String)
     Private ReadOnly _OnHold As New HashSet(Of Guid)
-    Public ReadOnly Url As String
 
     ''' <summary>Port 0 takes a free port; CertificateFile is the server's PKCS#12 file (no password).</summary>
     Public Sub New(ByVal Port As Integer, ByVal CertificateFile As String)
-        _Certificate = New X509Certificate2(CertificateFile, "")
-        _Listener = New TcpListener(IPAddress.Loopback, Port)
-        _Listener.Start()
-        Url = "https://127.0.0.1:" & CType(_Listener.LocalEndpoint, IPEndPoint).Port & "/AlvoZaKioskService.svc"
-        Dim t As New Threading.Thread(AddressOf Listen)
-        t.IsBackground = True
-        t.Start()
+        MyBase.New(Port, CertificateFile, "/AlvoZaKioskService.svc")
     End Sub
 
     ''' <summary>Each entry is an account's GUID, put on hold, or a name ("First Last") put on the no-trade list.</summary>
@@ -52,69 +38,17 @@ Public Class DepositSvcServer
         End SyncLock
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        _Listener.Stop()
-    End Sub
-
     Private Shared Function NameKey(ByVal Name As String) As String
         Return String.Join(" ", Name.ToUpperInvariant.Split({" "c}, StringSplitOptions.RemoveEmptyEntries))
     End Function
 
-    Private Sub Listen()
-        Do
-            Dim Client As TcpClient
-            Try
-                Client = _Listener.AcceptTcpClient()
-            Catch ex As Exception
-                Exit Sub
-            End Try
-            Dim t As New Threading.Thread(Sub() Serve(Client))
-            t.IsBackground = True
-            t.Start()
-        Loop
-    End Sub
-
-    ''' <summary>One request a connection: the TLS handshake, the HTTP request, the answer, the close.</summary>
-    Private Sub Serve(ByVal Client As TcpClient)
-        Try
-            Using Stream As New SslStream(Client.GetStream())
-                Stream.AuthenticateAsServer(_Certificate, False, System.Security.Authentication.SslProtocols.Tls12, False)
-                Dim Headers As String = ""
-                Do Until Headers.EndsWith(vbCrLf & vbCrLf)
-                    Dim b As Integer = Stream.ReadByte()
-                    If b < 0 Then Exit Sub
-                    Headers &= ChrW(b)
-                Loop
-                If Regex.IsMatch(Headers, "^Expect:\s*100-continue", RegexOptions.Multiline Or RegexOptions.IgnoreCase) Then Send(Stream, "HTTP/1.1 100 Continue" & vbCrLf & vbCrLf, Nothing)
-                Dim Body(CInt("0" & Regex.Match(Headers, "^Content-Length:\s*(\d+)", RegexOptions.Multiline Or RegexOptions.IgnoreCase).Groups(1).Value) - 1) As Byte
-                Dim Read As Integer = 0
-                While Read < Body.Length
-                    Dim n As Integer = Stream.Read(Body, Read, Body.Length - Read)
-                    If n = 0 Then Exit Sub
-                    Read += n
-                End While
-                Dim Status As String = "200 OK"
-                Dim Bytes As Byte()
-                Using Reply As Message = Answer(_Encoder.ReadMessage(New MemoryStream(Body), Integer.MaxValue, _Encoder.ContentType), Status), Out As New MemoryStream
-                    _Encoder.WriteMessage(Reply, Out)
-                    Bytes = Out.ToArray
-                End Using
-                Send(Stream, "HTTP/1.1 " & Status & vbCrLf & "Content-Type: " & _Encoder.ContentType & vbCrLf &
-                     "Content-Length: " & Bytes.Length & vbCrLf & "Connection: close" & vbCrLf & vbCrLf, Bytes)
-            End Using
-        Catch ex As Exception
-            ' A client that drops the connection or refuses the certificate gets no answer.
-        Finally
-            Client.Close()
-        End Try
-    End Sub
-
-    Private Shared Sub Send(ByVal Stream As SslStream, ByVal Head As String, ByVal Body As Byte())
-        Dim h As Byte() = Text.Encoding.ASCII.GetBytes(Head)
-        Stream.Write(h, 0, h.Length)
-        If Body IsNot Nothing Then Stream.Write(Body, 0, Body.Length)
-        Stream.Flush()
-    End Sub
+    Protected Overrides Function Respond(ByVal Headers As String, ByVal Body As Byte(), ByRef ContentType As String, ByRef Status As String) As Byte()
+        Using Reply As Message = Answer(_Encoder.ReadMessage(New MemoryStream(Body), Integer.MaxValue, _Encoder.ContentType), Status), Out As New MemoryStream
+            _Encoder.WriteMessage(Reply, Out)
+            ContentType = _Encoder.ContentType
+            Return Out.ToArray
+        End Using
+    End Function
 
     ''' <summary>The reply to a request, under the operation's reply action and relating to its message; a fault sets Status.</summary>
     Private Function Answer(ByVal Request As Message, ByRef Status As String) As Message

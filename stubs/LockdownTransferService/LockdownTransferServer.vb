@@ -18,14 +18,10 @@
 ' for 30 days after it (008 sets the site's LastTransferDate, which modStartup reads), and no
 ' stand-in may pass that check.
 
-Imports System.Net
-Imports System.Net.Security
-Imports System.Net.Sockets
-Imports System.Security.Cryptography.X509Certificates
 Imports System.Text.RegularExpressions
 
 Public Class LockdownTransferServer
-    Implements IDisposable
+    Inherits HttpsServer
 
     Private Shared ReadOnly Soap As XNamespace = "http://www.w3.org/2003/05/soap-envelope"
     Private Shared ReadOnly Wsa As XNamespace = "http://www.w3.org/2005/08/addressing"
@@ -47,8 +43,6 @@ Public Class LockdownTransferServer
         Public Complete As Boolean
     End Class
 
-    Private ReadOnly _Listener As TcpListener
-    Private ReadOnly _Certificate As X509Certificate2
     ''' <summary>Folders by "WAREHOUSE|SITE|FOLDER" (upper case); the upgrade is the one folder "UPGRADE".</summary>
     Private ReadOnly _Folders As New Dictionary(Of String, List(Of HeldFile))
     ''' <summary>Uploads in progress, by their transfer GUID.</summary>
@@ -58,17 +52,10 @@ Public Class LockdownTransferServer
     ''' <summary>The email codes of the sites registered for file transfer.</summary>
     Private ReadOnly _Registered As New HashSet(Of String)
     Public ReadOnly Notifications As New List(Of String)
-    Public ReadOnly Url As String
 
     ''' <summary>Port 0 takes a free port; CertificateFile is the server's PKCS#12 file (no password).</summary>
     Public Sub New(ByVal Port As Integer, ByVal CertificateFile As String)
-        _Certificate = New X509Certificate2(CertificateFile, "")
-        _Listener = New TcpListener(IPAddress.Loopback, Port)
-        _Listener.Start()
-        Url = "https://127.0.0.1:" & CType(_Listener.LocalEndpoint, IPEndPoint).Port & "/LockdownTransfer.svc"
-        Dim t As New Threading.Thread(AddressOf Listen)
-        t.IsBackground = True
-        t.Start()
+        MyBase.New(Port, CertificateFile, "/LockdownTransfer.svc")
     End Sub
 
     ''' <summary>The upgrade the maker publishes to every site: these files, dated by the newest.</summary>
@@ -110,75 +97,15 @@ Public Class LockdownTransferServer
         End SyncLock
     End Function
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        _Listener.Stop()
-    End Sub
-
     Private Function Folder(ByVal WarehouseCode As String, ByVal SiteCode As String, ByVal DestFolder As String) As List(Of HeldFile)
         Dim Key As String = If(DestFolder = "Upgrade", "UPGRADE", (WarehouseCode.Trim & "|" & SiteCode.Trim & "|" & DestFolder).ToUpperInvariant)
         If Not _Folders.ContainsKey(Key) Then _Folders(Key) = New List(Of HeldFile)
         Return _Folders(Key)
     End Function
 
-    Private Sub Listen()
-        Do
-            Dim Client As TcpClient
-            Try
-                Client = _Listener.AcceptTcpClient()
-            Catch ex As Exception
-                Exit Sub
-            End Try
-            Dim t As New Threading.Thread(Sub() Serve(Client))
-            t.IsBackground = True
-            t.Start()
-        Loop
-    End Sub
-
-    ''' <summary>One request a connection: the TLS handshake, the HTTP request, the answer, the close.</summary>
-    Private Sub Serve(ByVal Client As TcpClient)
-        Try
-            Using Stream As New SslStream(Client.GetStream())
-                Stream.AuthenticateAsServer(_Certificate, False, System.Security.Authentication.SslProtocols.Tls12, False)
-                Dim Headers As String = ""
-                Dim b As Integer
-                Do Until Headers.EndsWith(vbCrLf & vbCrLf)
-                    b = Stream.ReadByte()
-                    If b < 0 Then Exit Sub
-                    Headers &= ChrW(b)
-                Loop
-                If Regex.IsMatch(Headers, "^Expect:\s*100-continue", RegexOptions.Multiline Or RegexOptions.IgnoreCase) Then Send(Stream, "HTTP/1.1 100 Continue" & vbCrLf & vbCrLf, Nothing)
-                Dim Body(CInt("0" & Regex.Match(Headers, "^Content-Length:\s*(\d+)", RegexOptions.Multiline Or RegexOptions.IgnoreCase).Groups(1).Value) - 1) As Byte
-                Dim Read As Integer = 0
-                While Read < Body.Length
-                    Dim n As Integer = Stream.Read(Body, Read, Body.Length - Read)
-                    If n = 0 Then Exit Sub
-                    Read += n
-                End While
-                Dim Status As String = "200 OK"
-                Dim Reply As XElement = Answer(Envelope(Headers, Body), Status)
-                ' The envelope as the one part of an MTOM package, as the binding reads it.
-                Dim Boundary As String = "uuid:" & Guid.NewGuid.ToString & "+id=1"
-                Dim Part As String = "--" & Boundary & vbCrLf & "Content-ID: <http://tempuri.org/0>" & vbCrLf & "Content-Transfer-Encoding: 8bit" & vbCrLf &
-                    "Content-Type: application/xop+xml;charset=utf-8;type=""application/soap+xml""" & vbCrLf & vbCrLf &
-                    Reply.ToString(SaveOptions.DisableFormatting) & vbCrLf & "--" & Boundary & "--" & vbCrLf
-                Dim Bytes As Byte() = New Text.UTF8Encoding(False).GetBytes(Part)
-                Send(Stream, "HTTP/1.1 " & Status & vbCrLf &
-                     "Content-Type: multipart/related; type=""application/xop+xml""; boundary=""" & Boundary & """; start=""<http://tempuri.org/0>""; start-info=""application/soap+xml""" & vbCrLf &
-                     "Content-Length: " & Bytes.Length & vbCrLf & "Connection: close" & vbCrLf & vbCrLf, Bytes)
-            End Using
-        Catch ex As Exception
-            ' A client that drops the connection or refuses the certificate gets no answer.
-        Finally
-            Client.Close()
-        End Try
-    End Sub
-
-    Private Shared Sub Send(ByVal Stream As SslStream, ByVal Head As String, ByVal Body As Byte())
-        Dim h As Byte() = Text.Encoding.ASCII.GetBytes(Head)
-        Stream.Write(h, 0, h.Length)
-        If Body IsNot Nothing Then Stream.Write(Body, 0, Body.Length)
-        Stream.Flush()
-    End Sub
+    Protected Overrides Function Respond(ByVal Headers As String, ByVal Body As Byte(), ByRef ContentType As String, ByRef Status As String) As Byte()
+        Return Mtom(Answer(Envelope(Headers, Body), Status), ContentType)
+    End Function
 
     ''' <summary>
     ''' The request's envelope: the root part of its MTOM package, each xop:Include in it replaced by

@@ -21,27 +21,11 @@ Public Class UpgradeFtpServer
         _Listener = New TcpListener(IPAddress.Loopback, Port)
         _Listener.Start()
         Address = "127.0.0.1:" & CType(_Listener.LocalEndpoint, IPEndPoint).Port
-        Dim t As New Threading.Thread(AddressOf Listen)
-        t.IsBackground = True
-        t.Start()
+        HttpsServer.Accept(_Listener, AddressOf Serve)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         _Listener.Stop()
-    End Sub
-
-    Private Sub Listen()
-        Do
-            Dim Client As TcpClient
-            Try
-                Client = _Listener.AcceptTcpClient()
-            Catch ex As Exception
-                Exit Sub
-            End Try
-            Dim t As New Threading.Thread(Sub() Serve(Client))
-            t.IsBackground = True
-            t.Start()
-        Loop
     End Sub
 
     ''' <summary>One control connection: its commands answered in turn until QUIT or the close.</summary>
