@@ -517,6 +517,15 @@ Public Class Session
         Dim open As Integer = t.FindIndex(Function(x) x.IsSym("("))
         Dim values As Integer = t.FindIndex(Function(x) x.IsWord("VALUES"))
         If open < 0 OrElse values < open OrElse values + 1 >= t.Count Then Return t
+        Dim cols As List(Of List(Of Token)) = TSqlTranslator.SplitTop(t, open + 1, TSqlTranslator.FindClose(t, open) - 1)
+        Dim vals As List(Of List(Of Token)) = TSqlTranslator.SplitTop(t, values + 2, TSqlTranslator.FindClose(t, values + 1) - 1)
+        ' Only a value 'True' or 'False' asks for the table's bit columns.
+        Dim named As New List(Of Integer)
+        For i As Integer = 0 To Math.Min(cols.Count, vals.Count) - 1
+            Dim v As List(Of Token) = vals(i)
+            If v.Count = 1 AndAlso v(0).Kind = TokenKind.Str AndAlso (v(0).Text.Equals("True", StringComparison.OrdinalIgnoreCase) OrElse v(0).Text.Equals("False", StringComparison.OrdinalIgnoreCase)) Then named.Add(i)
+        Next
+        If named.Count = 0 Then Return t
         Dim bits As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
         Using c As SqliteCommand = _Cn.CreateCommand()
             c.CommandText = "SELECT name FROM pragma_table_info(@t) WHERE upper(type) = 'BIT'"
@@ -527,14 +536,11 @@ Public Class Session
                 End While
             End Using
         End Using
-        Dim cols As List(Of List(Of Token)) = TSqlTranslator.SplitTop(t, open + 1, TSqlTranslator.FindClose(t, open) - 1)
-        Dim vals As List(Of List(Of Token)) = TSqlTranslator.SplitTop(t, values + 2, TSqlTranslator.FindClose(t, values + 1) - 1)
-        For i As Integer = 0 To Math.Min(cols.Count, vals.Count) - 1
-            Dim v As List(Of Token) = vals(i)
-            If bits.Contains(cols(i)(0).Text) AndAlso v.Count = 1 AndAlso v(0).Kind = TokenKind.Str AndAlso (v(0).Text.Equals("True", StringComparison.OrdinalIgnoreCase) OrElse v(0).Text.Equals("False", StringComparison.OrdinalIgnoreCase)) Then
-                v(0).Text = If(v(0).Text.Equals("True", StringComparison.OrdinalIgnoreCase), "1", "0")
-                v(0).Kind = TokenKind.Num
-            End If
+        For Each i As Integer In named
+            If Not bits.Contains(cols(i)(0).Text) Then Continue For
+            Dim v As Token = vals(i)(0)
+            v.Text = If(v.Text.Equals("True", StringComparison.OrdinalIgnoreCase), "1", "0")
+            v.Kind = TokenKind.Num
         Next
         Return t
     End Function
