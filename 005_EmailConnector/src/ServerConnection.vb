@@ -338,7 +338,8 @@ Public Class ServerConnection
                     Thread.Sleep(5000)
                 End If
             End Try
-        Loop
+        ' A stopped connection's threads end here, connected or not (StopThread).
+        Loop Until _KillMainThread
     End Sub
 
     ''' <summary>

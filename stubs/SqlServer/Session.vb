@@ -204,9 +204,20 @@ Public Class Session
 
     Public Sub CommitTransaction()
         If _TranCount = 0 Then Throw New SqlErrorException(3902, "The COMMIT TRANSACTION request has no corresponding BEGIN TRANSACTION.")
+        ' A COMMIT that fails leaves the transaction open, as it still is in SQLite.
+        If _TranCount = 1 Then Raw("COMMIT")
         _TranCount -= 1
-        If _TranCount = 0 Then Raw("COMMIT")
     End Sub
+
+    ''' <summary>
+    ''' SQL Server rolls back the transaction of a deadlock victim (error 1205), ending its locks.
+    ''' True when a transaction was open.
+    ''' </summary>
+    Public Function RollbackVictim() As Boolean
+        If _TranCount = 0 Then Return False
+        RollbackTransaction()
+        Return True
+    End Function
 
     Public Sub RollbackTransaction()
         If _TranCount = 0 Then Throw New SqlErrorException(3903, "The ROLLBACK TRANSACTION request has no corresponding BEGIN TRANSACTION.")

@@ -184,7 +184,14 @@ Public Class TdsConnection
             If Environment.GetEnvironmentVariable("SQLSERVER_TRACE") = "1" Then Console.Error.WriteLine(ex.ToString())
             failure = New SqlErrorException(50000, ex.Message)
         End Try
+        If failure IsNot Nothing AndAlso failure.Number = 1205 Then EndVictim(w)
         WriteResults(w, results, failure, inProc, outputs)
+    End Sub
+
+    ''' <summary>A deadlock victim's transaction is rolled back, and the client is told it ended.</summary>
+    Private Sub EndVictim(w As TokenWriter)
+        Dim old As Byte() = _Session.TransactionDescriptor
+        If _Session.RollbackVictim() Then w.EnvChangeBytes(10, New Byte() {}, old)
     End Sub
 
     Private Sub WriteResults(w As TokenWriter, results As List(Of StatementResult), failure As SqlErrorException, inProc As Boolean, outputs As List(Of OutputParameter))
@@ -293,6 +300,7 @@ Public Class TdsConnection
             End Select
             w.Done(0, 0, False)
         Catch ex As SqlErrorException
+            If ex.Number = 1205 Then EndVictim(w)
             w.ErrorToken(ex.Number, ex.Severity, ex.Message)
             w.Done(TokenWriter.DONE_ERROR, 0, False)
         Catch ex As Exception
