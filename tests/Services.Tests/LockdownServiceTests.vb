@@ -66,8 +66,13 @@ Public Class LockdownServiceTests
         Dim Until As Date = Date.Now.AddSeconds(150)
         Do
             Threading.Thread.Sleep(2000)
-            Posted.DBFind(True, KioskTransactionList.DBFindEnum.ByGUID, Deposit.GUID)
-        Loop Until Posted.Item(0).IsPosted OrElse Date.Now > Until
+            Try
+                Posted.DBFind(True, KioskTransactionList.DBFindEnum.ByGUID, Deposit.GUID)
+            Catch ex As Exception When TypeOf ex.InnerException Is SqlClient.SqlException
+                ' The SQL Server stand-in locks the whole database file, so a read can wait out its
+                ' timeout while the service's threads write; the next poll reads again.
+            End Try
+        Loop Until (Posted.Count > 0 AndAlso Posted.Item(0).IsPosted) OrElse Date.Now > Until
         Assert.True(Posted.Item(0).IsPosted)
         Dim Residents As New FinancialEntityList
         Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Resident.EntityID, Nothing, Nothing)
