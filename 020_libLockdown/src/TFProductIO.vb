@@ -85,7 +85,7 @@ Public Class TFProductIO
 		Next
 
 		If Type = TFProductFileType.VendingMachineItem OrElse Not WriteFile Then Return _FileContents.ToString
-		If streamExport Is Nothing AndAlso (FileName Is Nothing OrElse FileName.Trim.Length = 0) Then
+		If FileName Is Nothing OrElse FileName.Trim.Length = 0 Then
 			Dim Folder As String = If(Customer IsNot Nothing AndAlso Type <> TFProductFileType.TFProducts, Customer.GetCustomerIOPath(True), GlobalSettings.StationConfig.SiteFolder)
 			FileName = Path.Combine(Folder, If(Type = TFProductFileType.VendorProducts, "vendorproducts.txt", "menu.txt"))
 		End If
