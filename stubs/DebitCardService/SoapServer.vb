@@ -1,5 +1,5 @@
 ' The SOAP 1.1 transport the web service stand-ins share (DebitCardServer, DepositServer,
-' TrustFundServer, VisitationLogServer; their projects compile this file from here): an HTTP
+' TrustFundServer, VisitationLogServer, CreditCardServer; their projects compile this file from here): an HTTP
 ' listener on http://127.0.0.1:PORT/ that reads each request's envelope, hands the call in its Body
 ' to the stand-in's Handle under a lock on the stand-in, and answers the result in the call's
 ' Response element (the call's namespace answered in kind), or a SOAP fault with status 500.

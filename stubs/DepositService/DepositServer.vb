@@ -5,12 +5,18 @@
 ' work makes to upload a vendor's phone time purchase (and its refunds and voids) to the trust
 ' fund, SaveRemoteTransactionsV2, and keeps each transaction as the elements the proxy sent: one
 ' sent again (the same TransactionGUID) is kept once, and a void must name a transaction kept here.
+' It also answers the card payment's tracking (020's CreditCard, Bond CC Pay and 005's card
+' payments): CreatePaymentTransaction opens a payment under its transaction GUID before the charge,
+' and UpdateLockdownPaymentTransaction records the card service's answer on a payment opened here
+' (its response, authorization and gift card number); a GUID opened twice, or an update of a
+' payment not opened here, fails.
 ' The wrapped request's namespace is answered in kind. Tokens and credentials are not checked.
 
 Public Class DepositServer
     Inherits SoapServer
 
     Private ReadOnly _Transactions As New List(Of XElement)
+    Private ReadOnly _Payments As New List(Of Payment)
     ''' <summary>Where each transaction kept is reported (the console of the started program).</summary>
     Public Log As TextWriter = TextWriter.Null
 
@@ -23,6 +29,25 @@ Public Class DepositServer
     Public Function Transactions() As List(Of XElement)
         SyncLock Me
             Return _Transactions.ToList
+        End SyncLock
+    End Function
+
+    ''' <summary>A card payment opened by CreatePaymentTransaction, with the update it received.</summary>
+    Public Class Payment
+        Public TransactionGUID As Guid
+        Public ResidentGUID As Guid
+        Public Amount As Long
+        Public Fee As Long
+        ''' <summary>"" until updated, then the card service's response as sent (TransactionApproved …).</summary>
+        Public CCResponse As String = ""
+        Public CCAuthorization As String = ""
+        Public GCNumber As Integer
+    End Class
+
+    ''' <summary>The card payments opened, each with the update it received.</summary>
+    Public Function Payments() As List(Of Payment)
+        SyncLock Me
+            Return _Payments.ToList
         End SyncLock
     End Function
 
@@ -55,6 +80,28 @@ Public Class DepositServer
                     Next
                 End If
                 Return New XElement(Result, New XElement(Call1.Name.Namespace + "ResultCode", Code))
+            Case "CreatePaymentTransaction", "UpdateLockdownPaymentTransaction"
+                Dim g As Guid = Guid.Parse(Field(Call1, "TransactionGUID"))
+                Dim p As Payment = _Payments.FirstOrDefault(Function(x) x.TransactionGUID = g)
+                Dim Code As String = "Success"
+                If Call1.Name.LocalName = "CreatePaymentTransaction" Then
+                    If p IsNot Nothing Then
+                        Code = "ServiceFailure"
+                    Else
+                        _Payments.Add(New Payment With {.TransactionGUID = g, .ResidentGUID = Guid.Parse(Field(Call1, "ResidentGUId")),
+                                                        .Amount = CLng(Field(Call1, "Amount")), .Fee = CLng(Field(Call1, "Fee"))})
+                        Log.WriteLine("Opened card payment " & g.ToString & ": " & Field(Call1, "Amount") & " cents, fee " & Field(Call1, "Fee") & ", resident " & Field(Call1, "ResidentGUId"))
+                    End If
+                ElseIf p Is Nothing Then
+                    Code = "ServiceFailure"
+                Else
+                    p.CCResponse = Field(Call1, "CCResponse")
+                    p.CCAuthorization = Field(Call1, "CCauthorization")
+                    p.GCNumber = CInt(Field(Call1, "GCNumber"))
+                    Log.WriteLine("Updated card payment " & g.ToString & ": " & p.CCResponse & ", authorization " & p.CCAuthorization & ", gift card " & p.GCNumber)
+                End If
+                Dim Responses As XNamespace = "WSResponseObjects"
+                Return New XElement(Responses + "GenericResponse", New XElement(Responses + "ResponseCode", Code))
             Case Else
                 Throw New NotSupportedException(Call1.Name.LocalName & " is not served by the deposit service stand-in.")
         End Select
