@@ -513,9 +513,16 @@ Public Class ResidentProperty
 	Public Shared Event CreditCardReleased(ByVal sender As ResidentProperty, ByVal e As EventArgs)
 
 	''' <summary>
-	''' Releases the item with its resident and saves it; the resident stays on the row.
+	''' Releases the item with its resident and saves it; the resident stays on the row. A stored
+	''' credit card (its item number the card service's payment method ID) is deleted from the card
+	''' service first; when that fails the item stays held.
 	''' </summary>
 	Public Sub Release(ByVal ReleaseTo As String, ByVal Released As Date, Optional ByVal GUIDReleaseBatch As Object = Nothing)
+		If PropertyGroupID = Globals.GlobalSettings.UserOptions.CreditCardStoragePropertyGroupID Then
+			Dim Residents As New FinancialEntityList
+			Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, EntityID)
+			CreditCard.DeleteResidentCreditCard(CInt(ItemNumber), Residents(0).GUIDRef)
+		End If
 		_row.ReleasedTo = TruncateStringForDB(_row, "ReleasedTo", ReleaseTo, False)
 		_row.DateReleased = Released
 		_row.UserIDReleased = Globals.GlobalSettings.CurrentUser.UserID

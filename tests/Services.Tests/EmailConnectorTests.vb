@@ -43,4 +43,62 @@ Public Class EmailConnectorTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A phone caller's card payment (CHARGERESIDENTCARD: the resident, his stored card's payment
+    ''' ticket, the amount): with the card service stand-in set by this test to approve, the connector
+    ''' charges the stored card, deposits the amount to the resident through the gift card fund and
+    ''' answers 1; the deposit service stand-in tracks the payment as approved.
+    ''' </summary>
+    <Fact>
+    Public Sub APhoneCardPaymentIsChargedAndDepositedToTheResident()
+        _Fixture.LogIn()
+        Dim Folder As String = Path.GetDirectoryName(GetType(EmailConnectorTests).Assembly.Location)
+        Using Trust As Process = Process.Start(New ProcessStartInfo("bash", """" & Path.Combine(Folder, "trust-certificate.sh") & """ """ & Folder & """") With {.UseShellExecute = False})
+            Trust.WaitForExit()
+            Assert.Equal(0, Trust.ExitCode)
+        End Using
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("CARD5", FinancialEntity.EntityGroupEnum.Resident, 0)
+        Dim GiftCards As New FinancialEntity With {.Name = "GIFT CARDS", .EntityGroup = FinancialEntity.EntityGroupEnum.SiteFund, .IsActive = True, .PrimaryBankAccountID = Resident.PrimaryBankAccountID}
+        GiftCards.OpenEntity(Globals.GlobalSettings.Database, 0, Nothing, "", False, Now, Now, "", 0, 0, False)
+        Using Cards As New CreditCardService.CreditCardServer(0), Deposits As New DepositService.DepositServer(0), Svc As New DepositService.DepositSvcServer(0, Path.Combine(Folder, "tokenized.pfx"))
+            Cards.Approves = True
+            With Globals.GlobalSettings.UserOptions
+                .CCServiceEndpoint = Cards.Url
+                .AlvoZaKioskServiceEndpoint = Deposits.Url
+                .AlvoZaKioskSVCEndpoint = Svc.Url
+                .GiftCardEntityID = GiftCards.EntityID
+                .CreditCardSiteCode = "CC5"
+            End With
+            ' A card stored as Store Credit Card stores it: an encrypted reader's swipe, track 1 in hex as its field 2.
+            Dim Swipe As String = "%B4111^DOE/JANE^?|0600|" & String.Concat(Text.Encoding.ASCII.GetBytes("%B4111111111111111^DOE/JANE^3012101?").Select(Function(b) b.ToString("X2"))) & "|||||||00"
+            Dim Ticket As Guid = CreditCard.StoreResidentCreditCard(Swipe, Resident.GUIDRef).PaymentTicket
+            Dim Repeater As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+            Repeater.Start()
+            Globals.GlobalSettings.UserOptions.PhoneServerPort = CType(Repeater.LocalEndpoint, Net.IPEndPoint).Port
+            Dim Connection As New EmailConnector.ServerConnection(EmailConnector.ServerConnection.ServiceTypes.EmailConnector, "127.0.0.1")
+            Dim Worker As New Threading.Thread(AddressOf Connection.StartThread) With {.IsBackground = True}
+            Worker.Start()
+            Try
+                Dim Accept As Threading.Tasks.Task(Of Net.Sockets.TcpClient) = Repeater.AcceptTcpClientAsync()
+                Assert.True(Accept.Wait(60000))
+                Using Client As Net.Sockets.TcpClient = Accept.Result
+                    Client.ReceiveTimeout = 90000
+                    Dim Reader As New BinaryReader(Client.GetStream)
+                    Dim Writer As New BinaryWriter(Client.GetStream)
+                    Assert.StartsWith("INFO;", Reader.ReadString())
+                    Writer.Write("REQUEST;SITE;CARD5;CHARGERESIDENTCARD;CARD5;" & Ticket.ToString & ";2500;False")
+                    Writer.Flush()
+                    Assert.Equal("RESULT;CARD5;" & Globals.GlobalSettings.UserOptions.PhoneSiteCode & ";CHARGERESIDENTCARD;1", Reader.ReadString())
+                End Using
+            Finally
+                Connection.StopThread()
+                Repeater.Stop()
+            End Try
+            Assert.Equal(2500L, Resident.GetPrimaryAccountBalance())
+            Dim Payment As DepositService.DepositServer.Payment = Assert.Single(Deposits.Payments)
+            Assert.Equal(2500L, Payment.Amount)
+            Assert.Equal("TransactionApproved", Payment.CCResponse)
+        End Using
+    End Sub
+
 End Class

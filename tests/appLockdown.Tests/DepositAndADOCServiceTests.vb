@@ -17,8 +17,8 @@ Public Class DepositAndADOCServiceTests
 
     ''' <summary>
     ''' Bond CC Pay on a resident's unpaid bond: the OFAC check of the resident's account passes and
-    ''' the stored card payoff dialog opens (its stored cards come from the card service, which is not
-    ''' here, so it says so and closes); once the OFAC staff hold the account, the check answers a
+    ''' the stored card payoff dialog opens (its stored cards come from the card service, which is
+    ''' down, so it says so and closes); once the OFAC staff hold the account, the check answers a
     ''' hit and the payoff does not open.
     ''' </summary>
     <Fact>
@@ -44,8 +44,12 @@ Public Class DepositAndADOCServiceTests
         Group.DBNew()
         Dim Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
         Dim Saved As Boolean = Globals.GlobalSettings.UserOptions.BondOptionsEnabled
+        ' The card service stand-in, stopped.
+        Dim Cards As New CreditCardService.CreditCardServer(0)
+        Cards.Dispose()
         Using Svc As New DepositService.DepositSvcServer(0, Path.Combine(Folder, "tokenized.pfx"))
             Globals.GlobalSettings.UserOptions.AlvoZaKioskSVCEndpoint = Svc.Url
+            Globals.GlobalSettings.UserOptions.CCServiceEndpoint = Cards.Url
             Globals.GlobalSettings.UserOptions.CreditCardStoragePropertyGroupID = Group.PropertyGroupID
             Globals.GlobalSettings.UserOptions.BondOptionsEnabled = True
             Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
@@ -63,11 +67,13 @@ Public Class DepositAndADOCServiceTests
                 ' The payoff dialog is open (loading its stored cards) when its card service error shows.
                 Window.OnDialog = Function(f As Form)
                                       If TypeOf f Is frmStoredCardPayoff OrElse Application.OpenForms.OfType(Of frmStoredCardPayoff).Any Then Payoff = True
+                                      If TypeOf f Is frmErrorBox Then Seen.Add(DirectCast(f, frmErrorBox).UserActionMsg)
                                       Return ReportScreenTests.Record(Seen)(f)
                                   End Function
                 Grid.Rows.Cast(Of UltraGridRow).Single(Function(r) CLng(r.Cells("TransactionID").Value) = BondID).Selected = True
                 Window.Watch(Sub() ScreenEntries.ClickItem(Screen, Bar, "BondCCPay"))
                 Assert.True(Payoff, String.Join(vbLf, Seen))
+                Assert.Contains(Seen, Function(s) s.Contains("problem accessing the stored credit cards"))
 
                 Svc.Hold(Resident.GUIDRef.ToString)
                 Payoff = False
