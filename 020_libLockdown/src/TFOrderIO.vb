@@ -7,8 +7,11 @@ Imports System.Xml
 ''' system, Import reads an order file from a customer into a customer order at the Inventory
 ''' location. Orders are written and read in the TF order layout: a header line
 ''' VERSION;SITECODE;REFERENCE;INVOICEID;DATEFINALIZED and one line per item
-''' RESIDENTID;ORDERCODE;QTY;AMOUNT (amount in cents). The XML formats write the same fields as XML
-''' (Order with Header attributes and one Item element per line). Format names the customer's
+''' RESIDENTID;ORDERCODE;QTY;AMOUNT (amount in cents), then the resident's
+''' LASTNAME;FIRSTNAME;MIDDLENAME;SURNAME;LOCATION1;LOCATION2;LOCATION3;LOCATION4, which an order file
+''' may leave off. The XML formats write the same fields as XML (Order with Header attributes and
+''' one Item element per line). An imported order is priced at the customer's price list, holds one
+''' customer entity per resident of the file with his lines, and is posted. Format names the customer's
 ''' format; vendor layouts other than these are not known to this class and use the TF layout.
 ''' </summary>
 Public Class TFOrderIO
@@ -119,6 +122,14 @@ Public Class TFOrderIO
 		ORDERCODE
 		QTY
 		AMOUNT
+		LASTNAME
+		FIRSTNAME
+		MIDDLENAME
+		SURNAME
+		LOCATION1
+		LOCATION2
+		LOCATION3
+		LOCATION4
 	End Enum
 
 	Private Const FileVersion As Integer = 1
@@ -140,6 +151,7 @@ Public Class TFOrderIO
 	Private _InvoiceID As String = ""
 	Private _DateFinalized As Date = Now
 	Private _Details As InventoryDetailList
+	Private _Residents As CustomerEntityList
 	Private _Products As New ProductList
 
 	Private ReadOnly Property IsXml As Boolean
@@ -167,10 +179,14 @@ Public Class TFOrderIO
 		Dim Header() As String = {CStr(FileVersion), GlobalSettings.Site.Code, Inv.Reference, CStr(Inv.InvoiceID), Inv.DateFinalized.ToString("MM/dd/yyyy HH:mm:ss")}
 		Dim Items As New List(Of String())
 		For Each Line As InvoiceDetail In Lines
-			Dim ResidentID As String = ""
+			Dim Resident As String() = {"", "", "", "", "", "", "", "", ""}
 			Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Line.OrderEntityID)
-			If Residents.Count > 0 Then ResidentID = Residents.Item(0).ResidentIDString
-			Items.Add(New String() {ResidentID, Line.ProductOrderCode, CStr(Line.QtyOrdered), CStr(Line.TotalAmount)})
+			If Residents.Count > 0 Then
+				With Residents.Item(0)
+					Resident = {.ResidentIDString, .LastName, .FirstName, .MiddleName, .SurName, .Location1, .Location2, .Location3, .Location4}
+				End With
+			End If
+			Items.Add(New String() {Resident(0), Line.ProductOrderCode, CStr(Line.QtyOrdered), CStr(Line.TotalAmount)}.Concat(Resident.Skip(1)).ToArray)
 		Next
 
 		If IsXml Then
@@ -221,6 +237,7 @@ Public Class TFOrderIO
 	Protected Overrides Function BeforeImport() As String
 		If Customer Is Nothing OrElse Inventory Is Nothing Then Throw New ArgumentException("The customer and the inventory location must be set before an order import.")
 		_Details = New InventoryDetailList
+		_Residents = New CustomerEntityList
 		If IsXml Then
 			' The XML file is read whole here; its lines then carry nothing to parse.
 			Dim Doc As New XmlDocument
@@ -230,7 +247,7 @@ Public Class TFOrderIO
 			Dim n As Integer = 1
 			For Each I As XmlElement In Doc.DocumentElement.SelectNodes("Item")
 				n += 1
-				ReadItem({I.GetAttribute("RESIDENTID"), I.GetAttribute("ORDERCODE"), I.GetAttribute("QTY"), I.GetAttribute("AMOUNT")}, n)
+				ReadItem([Enum].GetNames(GetType(TFOrderLine)).Select(Function(Name) I.GetAttribute(Name)).ToArray, n)
 			Next
 		End If
 		Return ""
@@ -263,18 +280,41 @@ Public Class TFOrderIO
 		_Products.DBFind(True, ProductList.DBFindEnum.ByOrderCode, OrderCode)
 		If _Products.Count = 0 Then Throw New Exception("Line " & LineNumber & ": product " & OrderCode & " not found.")
 		Dim P As Product = _Products.Item(0)
+		Dim Price As ProductPrice = GlobalSettings.GetCustomerPrices(Customer.EntityID).Find(ProductPriceList.FindEnum.ByProductID, P.ProductID)
+		If Price Is Nothing Then Throw New Exception("Line " & LineNumber & ": product " & OrderCode & " is not on the customer's price list.")
+		' One customer entity per resident of the file; SaveCustomerResidentOrders matches them by SSNString.
+		Dim Resident As CustomerEntity = _Residents.Find(CustomerEntityList.FindEnum.BySSNString, Field(Values, TFOrderLine.RESIDENTID))
+		If Resident Is Nothing Then
+			Resident = _Residents.NewCustomerEntity()
+			Resident.SSNString = Field(Values, TFOrderLine.RESIDENTID)
+			Resident.LastName = Field(Values, TFOrderLine.LASTNAME)
+			Resident.FirstName = Field(Values, TFOrderLine.FIRSTNAME)
+			Resident.MiddleName = Field(Values, TFOrderLine.MIDDLENAME)
+			Resident.SurName = Field(Values, TFOrderLine.SURNAME)
+			Resident.Location1 = Field(Values, TFOrderLine.LOCATION1)
+			Resident.Location2 = Field(Values, TFOrderLine.LOCATION2)
+			Resident.Location3 = Field(Values, TFOrderLine.LOCATION3)
+			Resident.Location4 = Field(Values, TFOrderLine.LOCATION4)
+		End If
 		Dim D As InventoryDetail = _Details.NewInventoryDetail()
+		D.CustomerEntityID = Resident.CustomerEntityID
 		D.ProductID = P.ProductID
 		D.ProductOrderCode = OrderCode
 		D.QtyOrdered = CInt(Qty)
-		D.VendorPrice = P.VendorPrice
-		D.ResidentPrice = P.SalePrice
+		' The line total sets the price the customer pays (VendorPrice), the order's total.
+		D.UnitOrderTotalAmount = Price.ResidentPrice * D.QtyOrdered
+		D.ResidentPrice = Price.ResidentPrice
+		D.ResidentSubTotalAmount = Price.ResidentPrice * D.QtyOrdered
 		D.DateOrdered = _DateFinalized
 	End Sub
 
+	Private Shared Function Field(ByVal Values() As String, ByVal Index As TFOrderLine) As String
+		Return If(Values.Length > Index, Values(Index).Trim, "")
+	End Function
+
 	''' <summary>
-	''' Places the customer order for the items read; an order whose reference (or invoice ID) was
-	''' imported before is refused when CheckForDuplicates is on.
+	''' Places and posts the customer order for the residents' items read; an order whose reference
+	''' (or invoice ID) was imported before is refused when CheckForDuplicates is on.
 	''' </summary>
 	Protected Overrides Function AfterImport() As String
 		If _Details.Count = 0 Then Return "The order file holds no items." & vbNewLine
@@ -287,7 +327,7 @@ Public Class TFOrderIO
 		Dim Warnings As String = ""
 		Dim Reference As Integer = 0
 		Integer.TryParse(_Reference, Reference)
-		Customer.CustomerOrder(GlobalSettings.Database, Nothing, Inventory, Reference, _Details, New CustomerEntityList, "Imported order " & _Reference, _DateFinalized, DateNow(), Guid, 0, 0, Warnings, _InvoiceID, False, False)
+		Customer.CustomerOrder(GlobalSettings.Database, Nothing, Inventory, Reference, _Details, _Residents, "Imported order " & _Reference, _DateFinalized, DateNow(), Guid, 0, 0, Warnings, _InvoiceID, False, True)
 		Return Warnings
 	End Function
 
@@ -295,6 +335,7 @@ Public Class TFOrderIO
 
 	Public Sub Dispose() Implements IDisposable.Dispose
 		_Details = Nothing
+		_Residents = Nothing
 		_Products = Nothing
 	End Sub
 

@@ -52,4 +52,99 @@ Public Class OrderVerifyTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' On a warehouse: a customer's order file in the TF layout (two residents, written as the
+    ''' site's invoice export writes them), taken from the customer's import folder by the service's
+    ''' automatic order import, becomes a posted order at the customer's prices that holds both
+    ''' residents with their lines, and a file with a line of quantity 0 goes to Failures; Verify
+    ''' Orders loads one resident's order by its number, takes the products' UPC scans, and Done
+    ''' marks it verified.
+    ''' </summary>
+    <Fact>
+    Public Sub AnImportedCustomerOrderHoldsItsResidentsAtTheCustomersPricesAndIsVerified()
+        If Globals.GlobalSettings.InventoryLocations.Count = 0 Then OpenSite.OpenEntity("Main Warehouse", FinancialEntity.EntityGroupEnum.Inventory, 0)
+        Globals.GlobalSettings.LoadSiteProducts()
+        Dim Location As FinancialEntity = Globals.GlobalSettings.InventoryLocations(0)
+        Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+        Dim Folder As String = Path.Combine(Path.GetTempPath(), "orders" & Tag)
+        Directory.CreateDirectory(Folder)
+        Globals.GlobalSettings.UserOptions.IsWarehouse = True
+        Dim Window As New ScreenEntries
+        Try
+            ' The customer with its price list, import format and folder.
+            Dim Prices As New PriceList With {.Name = "North " & Tag, .MarkupMethod = PriceList.MarkupMethodEnum.Manual, .IsActive = True}
+            Prices.DBNew()
+            Dim Customer As FinancialEntity = OpenSite.OpenEntity("NORTH COUNTY JAIL " & Tag, FinancialEntity.EntityGroupEnum.CustomerSite, 0)
+            Dim Detail As New CustomerDetail With {.EntityID = Customer.EntityID, .PriceListID = Prices.PriceListID, .Code = Tag, .ImportFormat = TFOrderIO.OrderFormatEnum.TFFormat, .ImportFolder = Folder}
+            Detail.DBNew()
+            ' Two products priced on the list only, stocked at the warehouse, each with its UPC.
+            Dim Code As Integer = CommissaryCycleTests.FreeCode(2)
+            Dim Stock As New InventoryDetailList
+            For i As Integer = 0 To 1
+                Dim p As Product = New ProductList().NewProduct
+                p.OrderCode = Code + i
+                p.ShortDescription = {"SOAP ", "COMB "}(i) & Tag
+                p.IsActive = True
+                p.DBNew()
+                Dim Price As New ProductPrice With {.PriceListID = Prices.PriceListID, .ProductID = p.ProductID, .ResidentPrice = {240, 115}(i), .IsActive = True}
+                Price.DBNew()
+                Dim ip As InventoryProduct = New InventoryProductList().NewInventoryProduct
+                ip.ProductID = p.ProductID
+                ip.InventoryID = Location.EntityID
+                ip.DBNew()
+                Dim UPC As ProductUPC = New ProductUPCList().NewProductUPC
+                UPC.UPC = Tag & i
+                UPC.ProductID = p.ProductID
+                UPC.DBNew()
+                Dim d As InventoryDetail = Stock.NewInventoryDetail
+                d.ProductID = p.ProductID
+                d.ProductOrderCode = p.OrderCode
+                d.UnitsReceived = 10
+            Next
+            Stock.InventoryAdjustment(Transaction.InventoryAdjustType.iatIncBeg, Globals.GlobalSettings.Database, Nothing, Location, 0, "", Now, Now, "", 0, 0)
+            Globals.GlobalSettings.LoadSiteProducts()
+            Globals.GlobalSettings.LoadCustomerSites()
+
+            Dim Smith As String = ";SMITH;JOHN;;;A;12;;", Jones As String = ";JONES;MARK;;;B;7;;"
+            File.WriteAllLines(Path.Combine(Folder, "Order5001.txt"), {"1;77;5001;31;" & Now.ToString("MM/dd/yyyy HH:mm:ss"),
+                "40117;" & Code & ";2;480" & Smith, "40117;" & Code + 1 & ";3;345" & Smith, "40118;" & Code + 1 & ";2;230" & Jones, "40118;" & Code & ";1;240" & Jones})
+            File.WriteAllLines(Path.Combine(Folder, "Order5002.txt"), {"1;77;5002;32;" & Now.ToString("MM/dd/yyyy HH:mm:ss"), "40117;" & Code & ";1;240", "40118;" & Code & ";0;0"})
+            Dim Warnings As String = New AutomaticOrderImporter().ImportOrders()
+            Assert.Equal(Customer.Name & ", Order5002.txt: Line 3: Line 3 has a bad quantity." & vbCrLf, Warnings)
+            Assert.Equal({"Order5001.txt", "Order5002.txt"}, {"Archive", "Failures"}.Select(Function(f) Path.GetFileNameWithoutExtension(Directory.GetFiles(Path.Combine(Folder, f)).Single)))
+
+            ' The order: posted at the list's prices, one customer entity per resident with his lines.
+            Dim Orders As New TransactionList
+            Orders.DBFind(True, TransactionList.DBFindEnum.TransactionByGUIDReference, Customer.EntityID & "-5001")
+            Assert.True(Orders.Item(0).IsPosted)
+            Assert.Equal(2 * 240 + 3 * 115 + 2 * 115 + 240, CInt(Orders.Item(0).WriteAmount))
+            Dim Residents As New CustomerEntityList
+            Residents.DBFind(True, CustomerEntityList.DBFindEnum.ByTransactionID, Orders.Item(0).TransactionID)
+            Assert.Equal({"40117 : SMITH,  JOHN A 12", "40118 : JONES,  MARK B 7"}, Residents.Cast(Of CustomerEntity).Select(Function(r) r.DisplayName & " " & r.DisplayLocation.Trim).OrderBy(Function(r) r))
+            Dim ReceiptNumber As Long = Residents.Cast(Of CustomerEntity).Single(Function(r) r.SSNString = "40118").CustomerEntityID
+
+            ' Verify Orders: the resident's order by its number, each unit's UPC scanned, Done.
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Verify Orders"))
+            Dim Screen As ucOrderVerify = DirectCast(Window.TopScreen(), ucOrderVerify)
+            MainWindowTests.Find(Of TextBox)(Screen, "txtCustomerEntityID").Text = CStr(ReceiptNumber)
+            CommissaryCycleTests.Handle(Screen, "txtCustomerEntityID_KeyPress", New KeyPressEventArgs(ChrW(13)))
+            For Each Scan As String In {Tag & "1", Tag & "1", Tag & "0"}
+                MainWindowTests.Find(Of TextBox)(Screen, "txtUPC").Text = Scan
+                CommissaryCycleTests.Handle(Screen, "txtUPC_KeyPress", New KeyPressEventArgs(ChrW(13)))
+            Next
+            Assert.Equal("COMPLETE", MainWindowTests.Find(Of Infragistics.Win.Misc.UltraLabel)(Screen, "lblVerified").Text)
+            CommissaryCycleTests.Handle(Screen, "cmdDone_Click")
+            Residents.DBFind(True, CustomerEntityList.DBFindEnum.ByID, ReceiptNumber)
+            Assert.True(Residents.Item(0).IsVerified)
+            Dim Lines As New InventoryDetailList
+            Lines.DBFind(True, InventoryDetailList.DBFindEnum.ByCustomerEntityID, ReceiptNumber)
+            Assert.Equal({"1 1", "2 2"}, Lines.Cast(Of InventoryDetail).Select(Function(l) l.QtyOrdered & " " & l.QtyShipped).OrderBy(Function(l) l))
+        Finally
+            CommissaryCycleTests.CloseScreens(Window)
+            Window.Close()
+            Globals.GlobalSettings.UserOptions.IsWarehouse = False
+            Directory.Delete(Folder, True)
+        End Try
+    End Sub
+
 End Class
