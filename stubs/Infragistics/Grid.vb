@@ -1943,7 +1943,8 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             Dim x As New BeforeExitEditModeEventArgs()
             RaiseEvent BeforeExitEditMode(Me, x)
             If x.Cancel Then e.Cancel = True : Return
-            If Not IsCurrentCellDirty Then Return
+            ' Mono's view never marks the cell dirty: an edit whose text differs from the cell's is one.
+            If Not IsCurrentCellDirty AndAlso Equals(CurrentCell.EditedFormattedValue, CurrentCell.FormattedValue) Then Return
             Dim cell As UltraGridCell = CellAt(e.RowIndex, e.ColumnIndex)
             If cell Is Nothing Then Return
             Dim b As New BeforeCellUpdateEventArgs(cell, e.FormattedValue)

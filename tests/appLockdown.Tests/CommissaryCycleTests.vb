@@ -274,6 +274,73 @@ Public Class CommissaryCycleTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Orders › Credit Orders with the keyboard: on a posted line of 2 soaps, 8 typed into the
+    ''' credit cell and left by Tab is refused by the screen's check, 2 is taken; saved and posted,
+    ''' the credit pays the resident back.
+    ''' </summary>
+    <Fact>
+    Public Sub ACreditQuantityTypedIntoTheGridIsCheckedAndPosted()
+        Globals.GlobalSettings.UserOptions.EnableOnsiteInventory = True
+        Using Goods As New Stock({250}, 0)
+            ' The order posted at once (the soap's stock not counted).
+            Dim Stocked As New InventoryProductList
+            Stocked.DBFind(True, InventoryProductList.DBFindEnum.ByProductID, Goods.Products(0).ProductID)
+            Stocked(0).IsQtyTracked = False
+            Dim Fund As FinancialEntity = Globals.GlobalSettings.SiteFunds.Cast(Of FinancialEntity).First(Function(f) f.EntityID = Globals.GlobalSettings.UserOptions.DefaultSaleEntityID)
+            Dim Store As New FinancialEntityList
+            Store.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Fund.CustomerID)
+            Dim Buyer As FinancialEntity = OpenSite.OpenEntity("CYK" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 2000)
+            Dim Order As New PreorderList
+            Order.AddPreorder(Goods.Products(0), Buyer, Fund, CStr(Goods.Products(0).OrderCode), 2, 0L, 0, False, Buyer.GetResidentPrices(Store(0)), Store(0), True, Stocked)
+            Order.DBUpdate()
+            Fund.Invoice(Globals.GlobalSettings.Database, "", False, Now, Now, "", True, False, Fund.EntityID, True, Nothing, Nothing, Buyer.EntityID, Buyer.PrimaryBankAccountID, False, False, -1)
+            Assert.Equal(1500L, CLng(Buyer.GetPrimaryAccountBalance))
+            Dim Window As New ScreenEntries
+            Dim Taken As New List(Of Integer)
+            Try
+                Window.Watch(Sub()
+                                 ClickItem(Window, "Credit Orders")
+                                 Dim Screen As ucResidentOrders = DirectCast(Window.TopScreen(), ucResidentOrders)
+                                 Screen.GetType.GetMethod("UcAccountFind1_ResidentSelected", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Screen, {Buyer, True})
+                                 Dim Credit As Control = Window.TopScreen()
+                                 Dim Grid As UltraGrid = MainWindowTests.Find(Of UltraGrid)(Credit, "gridTransactions")
+                                 Grid.Focus()
+                                 For Each Typed As String In {"8", "2"}
+                                     Grid.Rows(0).Cells("QtyPendingCredit").Activate()
+                                     Press(Grid, Typed & vbTab)
+                                     Taken.Add(CInt(Grid.Rows(0).Cells("QtyPendingCredit").Value))
+                                 Next
+                                 Handle(Credit, "cmdSave_Click")
+                                 Handle(Screen, "cmdSend_Click")
+                             End Sub)
+            Finally
+                CloseScreens(Window)
+                Window.Close()
+                Globals.GlobalSettings.UserOptions.EnableOnsiteInventory = False
+            End Try
+            Assert.Equal({0, 2}, Taken)
+            Assert.Equal(2000L, CLng(Buyer.GetPrimaryAccountBalance))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Keys typed into the grid's current cell as the message loop hands them on: each offered
+    ''' first to the keys the controls process (Tab), else given to the focused editor (or the grid)
+    ''' as its key-down and character messages.
+    ''' </summary>
+    Private Shared Sub Press(ByVal Grid As UltraGrid, ByVal Typed As String)
+        For Each k As Char In Typed
+            Dim Target As Control = If(Grid.IsCurrentCellInEditMode, Grid.EditingControl, Grid)
+            Dim Down As Message = Message.Create(Target.Handle, &H100, New IntPtr(AscW(k)), IntPtr.Zero)
+            If Target.PreProcessControlMessage(Down) = PreProcessControlState.MessageProcessed Then Continue For
+            For Each m As Message In {Down, Message.Create(Target.Handle, &H102, New IntPtr(AscW(k)), IntPtr.Zero)}
+                GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, {m})
+            Next
+            Application.DoEvents()
+        Next
+    End Sub
+
     ''' <summary>The resident's sales invoices (credits left out).</summary>
     Friend Shared Function SalesOf(ByVal Resident As FinancialEntity) As IEnumerable(Of Invoice)
         Dim Invoices As New InvoiceList
