@@ -636,6 +636,9 @@ Namespace Global.Infragistics.Win.UltraWinGrid
         Friend Sub AddWithoutView(column As UltraGridColumn)
             _cols.Add(column)
         End Sub
+        Friend Sub RemoveAll(match As Predicate(Of UltraGridColumn))
+            _cols.RemoveAll(match)
+        End Sub
         Public Function Exists(key As String) As Boolean
             Return Find(key) IsNot Nothing
         End Function
@@ -708,6 +711,8 @@ Namespace Global.Infragistics.Win.UltraWinGrid
         Friend Property View As DataGridViewColumn
         Friend Property IsBound As Boolean
         Friend Property IsUnbound As Boolean
+        ''' <summary>Added for a field of the data source, not by the designer or the code.</summary>
+        Friend Property FromData As Boolean
 
         Public ReadOnly Property Index As Integer
             Get
@@ -1411,12 +1416,14 @@ Namespace Global.Infragistics.Win.UltraWinGrid
                 If _source Is Nothing Then Return
                 ' Columns: the designer's first (in its order), then those the data adds.
                 Dim props As PropertyDescriptorCollection = ItemProperties(ResolveList(_source, _member))
+                ' A new data source shows its own fields: those an earlier one added that it lacks go.
+                band.Columns.RemoveAll(Function(c) c.FromData AndAlso props.Find(c.Key, True) Is Nothing)
                 For Each p As PropertyDescriptor In props
                     If GetType(IList).IsAssignableFrom(p.PropertyType) AndAlso p.PropertyType IsNot GetType(Byte()) Then Continue For
                     Dim col As UltraGridColumn = band.Columns.Find(p.Name)
                     If col IsNot Nothing AndAlso col.IsUnbound Then Continue For
                     If col Is Nothing Then
-                        col = New UltraGridColumn(p.Name)
+                        col = New UltraGridColumn(p.Name) With {.FromData = True}
                         col.Band = band
                         band.Columns.AddWithoutView(col)
                     End If

@@ -164,23 +164,27 @@ Public Class AdminOptionsToolsTests
     End Function
 
     ''' <summary>
-    ''' SQL Browser, behind its warning and access code, runs the query typed and shows its rows
-    ''' (the grid stand-in showed a data set's tables, not the rows of its table).
+    ''' SQL Browser, behind its warning and access code, runs each query typed and shows its rows
+    ''' in its own columns: a query with no rows shows an empty table, and the next query only its
+    ''' own columns (the grid stand-in showed a data set's tables, not the rows of its table; then
+    ''' it kept an earlier query's columns, whose empty cells failed the browser's row handler).
     ''' </summary>
     <Fact>
     Public Sub SqlBrowserShowsTheRowsOfTheQuery()
-        Dim Names As New List(Of String)
+        Dim Shown As New List(Of String)
         Dim Seen As List(Of String) = InAdminOptions(Sub(d)
                                                          ClickOnItsTab(d, "lblSQLBrowser")
                                                          Dim Browser As Control = TFGlobals.MainForm.Controls.Find("MainPanel", True).Single().Controls.OfType(Of ucSQLBrowser).Single()
-                                                         Browser.Controls.Find("txtQuery", True).Single().Text = "SELECT Name FROM Entities WHERE EntityID <= 3 ORDER BY EntityID"
-                                                         DirectCast(Browser.Controls.Find("cmdQuery", True).Single(), Button).PerformClick()
-                                                         For Each Row As Infragistics.Win.UltraWinGrid.UltraGridRow In MainWindowTests.Find(Of Infragistics.Win.UltraWinGrid.UltraGrid)(Browser, "gridSQL").Rows
-                                                             Names.Add(CStr(Row.Cells("Name").Value))
+                                                         Dim Grid As Infragistics.Win.UltraWinGrid.UltraGrid = MainWindowTests.Find(Of Infragistics.Win.UltraWinGrid.UltraGrid)(Browser, "gridSQL")
+                                                         For Each Query As String In {"SELECT Name FROM Entities WHERE EntityID <= 3 ORDER BY EntityID", "SELECT Name FROM Entities WHERE EntityID < 0", "SELECT EntityID FROM Entities WHERE EntityID = 2"}
+                                                             Browser.Controls.Find("txtQuery", True).Single().Text = Query
+                                                             DirectCast(Browser.Controls.Find("cmdQuery", True).Single(), Button).PerformClick()
+                                                             Shown.Add(String.Join(",", Grid.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).Select(Function(c) c.HeaderText)) & ":" &
+                                                                       String.Join(",", Grid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) CStr(r.Cells(0).Value))))
                                                          Next
                                                      End Sub, Answers("Yes", "TURTLE"))
         Assert.Equal(2, Seen.Count)
-        Assert.Equal({"Commissary", "General Fund", "Over / Short"}, Names)
+        Assert.Equal({"Name:Commissary,General Fund,Over / Short", "Name:", "EntityID:2"}, Shown)
     End Sub
 
     ''' <summary>
