@@ -73,6 +73,40 @@ Public Class Session
             Attach(other)
         Next
         CreateCatalogViews()
+        _ShadowedAt = -1
+        ShadowViews()
+    End Sub
+
+    Private _ShadowedAt As Long = -1
+    Private ReadOnly _Shadowed As New List(Of String)
+    ''' <summary>
+    ''' A view over another database is kept in its database as a view whose one row is its SQLite
+    ''' body (Create). Each connection makes that body its TEMP VIEW of the name, which stands
+    ''' before it, when it opens the database and when the database's schema has changed since.
+    ''' </summary>
+    Private Sub ShadowViews()
+        Dim version As Long = CLng(Scalar("PRAGMA main.schema_version", Nothing))
+        If version = _ShadowedAt Then Return
+        _ShadowedAt = version
+        For Each name As String In _Shadowed
+            Raw("DROP VIEW IF EXISTS temp." & TSqlTranslator.QuoteName(name))
+        Next
+        _Shadowed.Clear()
+        Using c As SqliteCommand = _Cn.CreateCommand()
+            c.CommandText = "SELECT name FROM main.sqlite_master WHERE type = 'view' AND sql LIKE '% AS tsql_view'"
+            Using r As SqliteDataReader = c.ExecuteReader()
+                While r.Read()
+                    _Shadowed.Add(r.GetString(0))
+                End While
+            End Using
+        End Using
+        For Each name As String In _Shadowed
+            Dim body As String = CStr(Scalar("SELECT tsql_view FROM main." & TSqlTranslator.QuoteName(name), Nothing))
+            For Each other As String In _Host.DatabaseNames().Where(Function(d) body.IndexOf(TSqlTranslator.QuoteName(d) & ".", StringComparison.OrdinalIgnoreCase) >= 0)
+                SchemaFor(other)
+            Next
+            Raw("CREATE TEMP VIEW " & TSqlTranslator.QuoteName(name) & " AS " & body)
+        Next
     End Sub
 
     Private _LoginDatabase As String
@@ -81,6 +115,7 @@ Public Class Session
     Public Sub Reset(endTransaction As Boolean)
         If endTransaction AndAlso _TranCount > 0 Then RollbackTransaction()
         If _TranCount = 0 AndAlso _LoginDatabase IsNot Nothing AndAlso Not _LoginDatabase.Equals(_Database, StringComparison.OrdinalIgnoreCase) Then UseDatabase(_LoginDatabase)
+        If _TranCount = 0 AndAlso _Cn IsNot Nothing Then ShadowViews()
     End Sub
 
     Private Sub Attach(name As String)
@@ -675,9 +710,9 @@ Public Class Session
                 Try
                     Raw("CREATE VIEW " & name & " AS " & body)
                 Catch ex As SqlErrorException When ex.Message.Contains("cannot reference objects in database")
-                    ' SQLite keeps a view over another database only for this connection.
-                    Raw("DROP VIEW IF EXISTS temp." & name.Trim())
-                    Raw("CREATE TEMP VIEW " & name & " AS " & body)
+                    ' SQLite keeps no view over another database: the database keeps its body (ShadowViews).
+                    Raw("CREATE VIEW " & name & " AS SELECT '" & body.Replace("'", "''") & "' AS tsql_view")
+                    ShadowViews()
                 End Try
             Case "STATISTICS"
             Case Else
@@ -743,6 +778,8 @@ Public Class Session
         Select Case kind
             Case "TABLE", "VIEW"
                 For Each part As List(Of Token) In TSqlTranslator.SplitTop(t, i, t.Count - 1)
+                    ' A view over another database: its TEMP VIEW first, then the view its database keeps.
+                    If kind = "VIEW" AndAlso Not tr.Emit(part).Contains(".") Then Raw("DROP VIEW IF EXISTS temp." & tr.Emit(part))
                     Raw("DROP " & kind & If(ifExists, " IF EXISTS ", " ") & tr.Emit(part))
                 Next
             Case "INDEX"

@@ -188,6 +188,32 @@ Public Class AdminOptionsToolsTests
     End Sub
 
     ''' <summary>
+    ''' Receipt View, behind its access code, makes a site's WarehouseReceipts view over the
+    ''' customers of the site chosen in the active sites list; on another site than that one the
+    ''' view is still there for the program's next connection, after the tool is closed (the SQL
+    ''' Server stand-in made a view over another database for the tool's connection only).
+    ''' </summary>
+    <Fact>
+    Public Sub ReceiptViewMakesAViewOverTheChosenSiteThatLasts()
+        Dim Home As Site = Globals.GlobalSettings.Site
+        Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim ID As Integer = CInt(Globals.GlobalSettings.Database.SQLScalar("INSERT INTO CustomerEntities (SSNString) VALUES (@SSN); SELECT MAX(CustomerEntityID) FROM CustomerEntities", {New System.Data.SqlClient.SqlParameter("@SSN", Tag)}))
+        ResidentScreenTests.OnANewSite("RECEIPT SITE",
+            Sub()
+                Dim Seen As List(Of String) = InAdminOptions(Sub(d)
+                                                                 Dim Combo As Infragistics.Win.UltraWinEditors.UltraComboEditor = MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(d, "cmbActiveSites")
+                                                                 For i As Integer = 0 To Combo.Items.Count - 1
+                                                                     If CType(Combo.Items(i).DataValue, Site).SiteID = Home.SiteID Then Combo.SelectedIndex = i
+                                                                 Next
+                                                                 ClickOnItsTab(d, "lblCreateReceiptView")
+                                                             End Sub, Answers("OK", "<RECEIPT_VIEW_PASSWORD>", "OK"))
+                Assert.Contains("MessageBoxForm [View Created into database " & Home.SiteID & "]", Seen)
+                System.Data.SqlClient.SqlConnection.ClearAllPools()
+                Assert.Equal(Tag, WarehouseReceipt.GetResidentIDForReceiptNumber(CStr(ID)))
+            End Sub)
+    End Sub
+
+    ''' <summary>
     ''' With the backup folder typed and saved: Backup Now writes the site's backup, Restore makes
     ''' a new site from it that holds the site's residents, and Delete Site removes that site again
     ''' (the SQL Server stand-in refused RESTORE).
