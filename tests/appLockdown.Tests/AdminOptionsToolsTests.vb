@@ -164,23 +164,53 @@ Public Class AdminOptionsToolsTests
     End Function
 
     ''' <summary>
-    ''' SQL Browser, behind its warning and access code, runs the query typed and shows its rows
-    ''' (the grid stand-in showed a data set's tables, not the rows of its table).
+    ''' SQL Browser, behind its warning and access code, runs each query typed and shows its rows
+    ''' in its own columns: a query with no rows shows an empty table, and the next query only its
+    ''' own columns (the grid stand-in showed a data set's tables, not the rows of its table; then
+    ''' it kept an earlier query's columns, whose empty cells failed the browser's row handler).
     ''' </summary>
     <Fact>
     Public Sub SqlBrowserShowsTheRowsOfTheQuery()
-        Dim Names As New List(Of String)
+        Dim Shown As New List(Of String)
         Dim Seen As List(Of String) = InAdminOptions(Sub(d)
                                                          ClickOnItsTab(d, "lblSQLBrowser")
                                                          Dim Browser As Control = TFGlobals.MainForm.Controls.Find("MainPanel", True).Single().Controls.OfType(Of ucSQLBrowser).Single()
-                                                         Browser.Controls.Find("txtQuery", True).Single().Text = "SELECT Name FROM Entities WHERE EntityID <= 3 ORDER BY EntityID"
-                                                         DirectCast(Browser.Controls.Find("cmdQuery", True).Single(), Button).PerformClick()
-                                                         For Each Row As Infragistics.Win.UltraWinGrid.UltraGridRow In MainWindowTests.Find(Of Infragistics.Win.UltraWinGrid.UltraGrid)(Browser, "gridSQL").Rows
-                                                             Names.Add(CStr(Row.Cells("Name").Value))
+                                                         Dim Grid As Infragistics.Win.UltraWinGrid.UltraGrid = MainWindowTests.Find(Of Infragistics.Win.UltraWinGrid.UltraGrid)(Browser, "gridSQL")
+                                                         For Each Query As String In {"SELECT Name FROM Entities WHERE EntityID <= 3 ORDER BY EntityID", "SELECT Name FROM Entities WHERE EntityID < 0", "SELECT EntityID FROM Entities WHERE EntityID = 2"}
+                                                             Browser.Controls.Find("txtQuery", True).Single().Text = Query
+                                                             DirectCast(Browser.Controls.Find("cmdQuery", True).Single(), Button).PerformClick()
+                                                             Shown.Add(String.Join(",", Grid.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).Select(Function(c) c.HeaderText)) & ":" &
+                                                                       String.Join(",", Grid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) CStr(r.Cells(0).Value))))
                                                          Next
                                                      End Sub, Answers("Yes", "TURTLE"))
         Assert.Equal(2, Seen.Count)
-        Assert.Equal({"Commissary", "General Fund", "Over / Short"}, Names)
+        Assert.Equal({"Name:Commissary,General Fund,Over / Short", "Name:", "EntityID:2"}, Shown)
+    End Sub
+
+    ''' <summary>
+    ''' Receipt View, behind its access code, makes a site's WarehouseReceipts view over the
+    ''' customers of the site chosen in the active sites list; on another site than that one the
+    ''' view is still there for the program's next connection, after the tool is closed (the SQL
+    ''' Server stand-in made a view over another database for the tool's connection only).
+    ''' </summary>
+    <Fact>
+    Public Sub ReceiptViewMakesAViewOverTheChosenSiteThatLasts()
+        Dim Home As Site = Globals.GlobalSettings.Site
+        Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim ID As Integer = CInt(Globals.GlobalSettings.Database.SQLScalar("INSERT INTO CustomerEntities (SSNString) VALUES (@SSN); SELECT MAX(CustomerEntityID) FROM CustomerEntities", {New System.Data.SqlClient.SqlParameter("@SSN", Tag)}))
+        ResidentScreenTests.OnANewSite("RECEIPT SITE",
+            Sub()
+                Dim Seen As List(Of String) = InAdminOptions(Sub(d)
+                                                                 Dim Combo As Infragistics.Win.UltraWinEditors.UltraComboEditor = MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(d, "cmbActiveSites")
+                                                                 For i As Integer = 0 To Combo.Items.Count - 1
+                                                                     If CType(Combo.Items(i).DataValue, Site).SiteID = Home.SiteID Then Combo.SelectedIndex = i
+                                                                 Next
+                                                                 ClickOnItsTab(d, "lblCreateReceiptView")
+                                                             End Sub, Answers("OK", "<RECEIPT_VIEW_PASSWORD>", "OK"))
+                Assert.Contains("MessageBoxForm [View Created into database " & Home.SiteID & "]", Seen)
+                System.Data.SqlClient.SqlConnection.ClearAllPools()
+                Assert.Equal(Tag, WarehouseReceipt.GetResidentIDForReceiptNumber(CStr(ID)))
+            End Sub)
     End Sub
 
     ''' <summary>
