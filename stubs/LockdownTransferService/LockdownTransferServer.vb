@@ -5,14 +5,16 @@
 ' made by stubs/DebitCardService/trust-certificate.sh. It answers the file transfer calls of
 ' WebServices (UpdateCustomerSite, ReceiveCustomerFileList, GetFileTransferFile,
 ' DeleteCustomerFile, UploadFileTranserFile, GetLastUpgradeDate) and the offsite backup's
-' UploadLockdownBackup (and its failure notice), and keeps in memory what it is sent: each
-' warehouse's folders for its customer sites (ToSite: what the warehouse sends a site; FromSite:
-' what a site sends its warehouse), the backups the sites send off site, and the upgrade the maker
-' publishes (the files it is given at its start), so each answer is computed from the calls
-' before it. A site is known by its email code: the warehouse names a customer site by it (the
-' customer's WebPack email code) and a site sends its own files under it; a site that asks for
-' what its warehouse sent it is answered for the email code that signs its call (the request
-' names it by its LOFTS code). Credentials are not checked, but a file is taken only from a site
+' UploadLockdownBackup (and its failure notice), and Resident Web Export's UploadResidents and
+' CloseResidentsNotInGUIDList, and keeps in memory what it is sent: each warehouse's folders for
+' its customer sites (ToSite: what the warehouse sends a site; FromSite: what a site sends its
+' warehouse), the backups the sites send off site, the residents each site uploads for the website
+' (closed when a full export leaves them out), and the upgrade the maker publishes (the files it
+' is given at its start), so each answer is computed from the calls before it. A site is known by
+' its email code: the warehouse names a customer site by it (the customer's WebPack email code), a
+' site sends its own files and residents under it, and a site that asks for what its warehouse
+' sent it is answered for the email code that signs its call (the request names it by its LOFTS
+' code). Credentials are not checked, but a file is taken only from a site
 ' the maker has registered for file transfer, and only a test's own call (Register) registers one:
 ' the program takes a completed file transfer as contact with the maker and skips its licence check
 ' for 30 days after it (008 sets the site's LastTransferDate, which modStartup reads), and no
@@ -43,12 +45,20 @@ Public Class LockdownTransferServer
         Public Complete As Boolean
     End Class
 
+    ''' <summary>A resident a site uploaded (the members of its ResidentData by name), closed when a full export leaves him out.</summary>
+    Public Class HeldResident
+        Public Data As New Dictionary(Of String, String)
+        Public Closed As Boolean
+    End Class
+
     ''' <summary>Folders by "WAREHOUSE|SITE|FOLDER" (upper case); the upgrade is the one folder "UPGRADE".</summary>
     Private ReadOnly _Folders As New Dictionary(Of String, List(Of HeldFile))
     ''' <summary>Uploads in progress, by their transfer GUID.</summary>
     Private ReadOnly _Uploads As New Dictionary(Of String, MemoryStream)
     ''' <summary>Backups by site email code: the files a site sends off site.</summary>
     Private ReadOnly _Backups As New Dictionary(Of String, List(Of HeldFile))
+    ''' <summary>The residents a site uploads for the website: by its email code, then by the resident's GUID.</summary>
+    Private ReadOnly _Residents As New Dictionary(Of String, Dictionary(Of String, HeldResident))
     ''' <summary>The email codes of the sites registered for file transfer.</summary>
     Private ReadOnly _Registered As New HashSet(Of String)
     Public ReadOnly Notifications As New List(Of String)
@@ -88,6 +98,18 @@ Public Class LockdownTransferServer
         SyncLock Me
             Return If(_Backups.ContainsKey(EmailCode), _Backups(EmailCode).ToArray, {})
         End SyncLock
+    End Function
+
+    ''' <summary>The residents a site (by its email code) has uploaded.</summary>
+    Public Function Residents(ByVal EmailCode As String) As HeldResident()
+        SyncLock Me
+            Return SiteResidents(EmailCode).Values.ToArray
+        End SyncLock
+    End Function
+
+    Private Function SiteResidents(ByVal EmailCode As String) As Dictionary(Of String, HeldResident)
+        If Not _Residents.ContainsKey(EmailCode) Then _Residents(EmailCode) = New Dictionary(Of String, HeldResident)
+        Return _Residents(EmailCode)
     End Function
 
     ''' <summary>The files held in a warehouse's folder (FromSite or ToSite) for a customer site.</summary>
@@ -224,6 +246,19 @@ Public Class LockdownTransferServer
                 Return Authenticated(Upload(Field(Call1, "transferGuid"), CInt(Field(Call1, "offset")), StreamBytes(Call1.Element(Service + "mStream")), Folder(Warehouse, Site, DestFolder), FileName))
             Case "UploadLockdownBackup"
                 Return Backup(EmailCode, Call1)
+            Case "UploadResidents"
+                ' Each resident is held (in place of an earlier upload of his GUID) and open.
+                For Each Resident As XElement In Call1.Element(Service + "residents").Elements
+                    Dim Held As New HeldResident With {.Data = Resident.Elements.ToDictionary(Function(x) x.Name.LocalName, Function(x) x.Value)}
+                    SiteResidents(EmailCode)(Field(Resident, "GUID").ToLowerInvariant) = Held
+                Next
+                Return Authenticated("")
+            Case "CloseResidentsNotInGUIDList"
+                Dim Active As New HashSet(Of String)(Call1.Element(Service + "activeResidentGUIDs").Elements.Select(Function(g) g.Value.ToLowerInvariant))
+                For Each Held As KeyValuePair(Of String, HeldResident) In SiteResidents(EmailCode)
+                    If Not Active.Contains(Held.Key) Then Held.Value.Closed = True
+                Next
+                Return Authenticated("")
             Case "CreateAdminNotificationFromLockdown"
                 Notifications.Add(EmailCode & ": " & Field(Call1, "notification"))
                 Return Authenticated("")

@@ -3,7 +3,7 @@
 ''' stand-in (stubs/LockdownTransferService) reached through the site's LockdownTransferEndpoint: a
 ''' file one side sends as the service's pending transfers send it (TransferThreadWrapper's
 ''' FileUpload) is downloaded by the other side's Check for Products (a site) or Check For Orders
-''' (a warehouse).
+''' (a warehouse); Resident Web Export uploads the residents to it.
 ''' </summary>
 <Collection("Program")>
 Public Class InternetTransferTests
@@ -117,6 +117,32 @@ Public Class InternetTransferTests
                 Globals.GlobalSettings.UserOptions.IsWarehouse = False
                 File.Delete(Order)
                 Directory.Delete(Path.GetDirectoryName(Downloaded), True)
+            End Try
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Program › Import/Export › Resident Web Export uploads the site's active residents to the
+    ''' website through the transfer server (the site's endpoint, access token and email code) and
+    ''' closes there those no longer active: it ends with the count uploaded, and the transfer
+    ''' server holds the residents, open.
+    ''' </summary>
+    <Fact>
+    Public Sub ResidentWebExportUploadsTheActiveResidents()
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("RWE" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 0)
+        Using Transfer As LockdownTransferService.LockdownTransferServer = Server()
+            Options(Transfer.Url, 4951, False)
+            Dim Window As New ScreenEntries
+            Try
+                Dim Shown As String = Window.Click("M", "Resident Web Export")
+                Dim Held As LockdownTransferService.LockdownTransferServer.HeldResident() = Transfer.Residents("4951")
+                Assert.Contains("Resident web export complete." & vbLf & "Number of Residents uploaded: " & Held.Length, Shown.Replace(vbCr, ""))
+                Dim Uploaded As LockdownTransferService.LockdownTransferServer.HeldResident = Held.Single(Function(r) New Guid(r.Data("GUID")) = Resident.GUIDRef)
+                Assert.Equal(Resident.LastName, Uploaded.Data("LastName"))
+                Assert.Empty(Held.Where(Function(r) r.Closed))
+            Finally
+                Window.Close()
+                Globals.GlobalSettings.UserOptions.FileTransferEnabled = False
             End Try
         End Using
     End Sub
