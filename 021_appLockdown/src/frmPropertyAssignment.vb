@@ -147,7 +147,7 @@ Public Class frmPropertyAssignment
                         ' Looks up the unassigned stock for this group at the selected inventory
                         ' location. Stock is counted per item, so Qty 3 needs at least 3 entries
                         ' in the list.
-                        ResidentProperties.DBFind(True, ResidentPropertyList.DBFindEnum.ByGroupID, PodPropertyGroupID, 0, InventoryEntityID)
+                        ResidentProperties.DBFind(True, ResidentPropertyList.DBFindEnum.ByGroupIDUnassigned, PodPropertyGroupID, 0, InventoryEntityID)
 
                         ' first make sure there is enough property to assign to each
                         If ResidentProperties.Count < Qty Then

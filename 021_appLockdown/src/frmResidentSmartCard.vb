@@ -72,7 +72,7 @@ Public Class frmResidentSmartCard
                                 ' unassigned. No match means the card's stored resident ID is
                                 ' shown as unknown.
                                 Dim tmpProperty As New ResidentPropertyList()
-                                tmpProperty.DBFind(True, ResidentPropertyList.DBFindEnum.ByGroupID, GlobalSettings.UserOptions.SmartCardPropertyGroupID(""), 0, GlobalSettings.UserOptions.SmartCardPropertyInventoryID(""))
+                                tmpProperty.DBFind(True, ResidentPropertyList.DBFindEnum.ByGroupIDUnassigned, GlobalSettings.UserOptions.SmartCardPropertyGroupID(""), 0, GlobalSettings.UserOptions.SmartCardPropertyInventoryID(""))
                                 tmpProperty.ActivateFilter("ItemNumber = '" & _SmartCard.CSN & "'", "", DataViewRowState.CurrentRows)
                                 If tmpProperty.Count > 0 Then
                                     _Message = "Resident: Unassigned" & vbCrLf & _

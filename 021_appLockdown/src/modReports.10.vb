@@ -985,7 +985,7 @@ Partial Module modReports
         Dim Report As New rptResidentProperty With {.ShowDateGroup = True, .ShowItemNumber = True, .ShowLocation = True, .ShowUser = True, .ShowValue = True}
         Report.ResidentPropertyList = Items
         Report.Title = "Facility Received Property"
-        Report.Subtitle = If(Group Is Nothing, "", Group.ToString & vbCrLf) & TransactionSubtitle(StartDate, EndDate)
+        Report.Subtitle = If(Group Is Nothing, "", Group.GroupName & vbCrLf) & TransactionSubtitle(StartDate, EndDate)
         ShowReport(Destination, Report, "", 1)
     End Sub
 

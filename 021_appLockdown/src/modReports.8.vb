@@ -772,7 +772,7 @@ Partial Module modReports
         Report._RetiredReport = (Kind = ResidentPropertyList.DBFindEnum.ByEntityIDRetired)
         Report.ResidentPropertyList = Items
         Report.Title = Title
-        Report.Subtitle = If(Resident Is Nothing, If(Group Is Nothing, "", Group.ToString), Resident.DisplayNameID) & vbCrLf & TransactionSubtitle(StartDate, EndDate)
+        Report.Subtitle = If(Resident Is Nothing, If(Group Is Nothing, "", Group.GroupName), Resident.DisplayNameID) & vbCrLf & TransactionSubtitle(StartDate, EndDate)
         ShowReport(Destination, Report, "", 1)
     End Sub
 

@@ -433,7 +433,7 @@ Partial Public Class ucInmate
     Private Sub LoadProperty(Optional ByVal SelectedGUIDReference As String = "")
         Dim res As New ResidentPropertyList
         If lblView.Text = ViewActivePropertyMenu Then
-            res.DBFind(True, ResidentPropertyList.DBFindEnum.AllActive, _Inmate.EntityID, 0, 0)
+            res.DBFind(True, ResidentPropertyList.DBFindEnum.ByEntityIDActive, _Inmate.EntityID, 0, 0)
         ElseIf lblView.Text = ViewRetiredPropertyMenu Then
             res.DBFind(True, ResidentPropertyList.DBFindEnum.ByEntityIDRetired, _Inmate.EntityID, 0, 0)
         ElseIf lblView.Text = ViewReleasedPropertyMenu Then

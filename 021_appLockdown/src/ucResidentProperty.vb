@@ -569,7 +569,7 @@ Public Class ucResidentProperty
             End If
         Else ' view by specific group
             If _PropertyDisplay = PropertyDisplayList.Assigned Then
-                ResidentPropertyList.DBFind(True, ResidentPropertyList.DBFindEnum.ByGroupID, _SelectedPropertyGroupID, 0, InventoryEntityID())
+                ResidentPropertyList.DBFind(True, ResidentPropertyList.DBFindEnum.ByGroupIDAssigned, _SelectedPropertyGroupID, 0, InventoryEntityID())
             Else
                 ResidentPropertyList.DBFind(True, ResidentPropertyList.DBFindEnum.ByGroupIDUnassigned, _SelectedPropertyGroupID, 0, InventoryEntityID())
             End If

@@ -4,7 +4,8 @@ Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
 ''' The resident area's jobs through their screens: property received on the property screen and
-''' its reports, the resident screen's Balance Details and CR-203 reports, restrictions, a job
+''' its reports, the resident screen's Property tab (Active view, Return, Assign), the resident
+''' screen's Balance Details and CR-203 reports, restrictions, a job
 ''' assignment on Assignment Edit, and two residents merged.
 ''' </summary>
 <Collection("Program")>
@@ -55,7 +56,7 @@ Public Class ResidentAreaTests
     ''' <summary>
     ''' Residents › Property › New receives a described item into the property room: it is saved
     ''' unassigned at the screen's location and listed; Property Reports' Received Property with no
-    ''' resident or group lists what residents received.
+    ''' resident or group lists what residents received, and for a group names the group.
     ''' </summary>
     <Fact>
     Public Sub PropertyReceivedOnThePropertyScreenIsSavedAndReported()
@@ -96,6 +97,11 @@ Public Class ResidentAreaTests
             MainWindowTests.Find(Of Infragistics.Win.UltraWinSchedule.UltraCalendarCombo)(Reports, "dtEndDate").Value = Today.AddDays(1)
             Dim Text As String = Viewed(Window, Sub() MainWindowTests.Find(Of Button)(Reports, "cmdView").PerformClick(), Seen)
             Assert.True(Text.Contains(Item) AndAlso Text.Contains(Resident.LastName), Text & " " & String.Join("; ", Seen))
+            ' For the item's group, the report's subtitle names the group.
+            Dim ReportGroups As Infragistics.Win.UltraWinEditors.UltraComboEditor = MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(Reports, "cmbGroups")
+            ReportGroups.SelectedItem = ReportGroups.Items.Cast(Of Infragistics.Win.ValueListItem).Single(Function(i) i.DisplayText = Group.GroupName)
+            Text = Viewed(Window, Sub() MainWindowTests.Find(Of Button)(Reports, "cmdView").PerformClick(), Seen)
+            Assert.True(Text.Contains(Item) AndAlso Text.Split(CChar(vbLf)).Any(Function(l) l.Contains("Transactions From") AndAlso l.Contains(Group.GroupName)), Text & " " & String.Join("; ", Seen))
             Assert.Empty(Seen)
         Finally
             Window.Close()
@@ -127,6 +133,101 @@ Public Class ResidentAreaTests
             Assert.Contains("Booking Date", Text)
             Assert.DoesNotContain("Label1", Text)
             Assert.Empty(Seen)
+        Finally
+            Window.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The resident screen's Property tab opens on its Active view: it lists the property the
+    ''' resident holds and not another resident's, and Return on it gives his item back.
+    ''' </summary>
+    <Fact>
+    Public Sub ThePropertyTabsActiveViewListsTheResidentsOwnPropertyAndReturnsIt()
+        Dim Group As PropertyGroup = NewGroup()
+        Dim Holder As FinancialEntity = OpenSite.OpenEntity("PAH" & Unique(), FinancialEntity.EntityGroupEnum.Resident, 0)
+        Dim Other As FinancialEntity = OpenSite.OpenEntity("PAO" & Unique(), FinancialEntity.EntityGroupEnum.Resident, 0)
+        Holder.CreateProperty("SHEET " & Holder.LastName, 500, CInt(Group.PropertyGroupID), Now, "", "", "", "", "")
+        Other.CreateProperty("RADIO " & Other.LastName, 2500, CInt(Group.PropertyGroupID), Now, "", "", "", "", "")
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Try
+            Dim Screen As ucInmate = ResidentBillingScreenTests.OpenResidentScreen(Window)
+            Choose(Screen, Holder)
+            Dim Tabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = MainWindowTests.Find(Of Infragistics.Win.UltraWinTabControl.UltraTabControl)(Screen, "UltraTabControl1")
+            Tabs.SelectedTab = Tabs.Tabs("Property")
+            Dim Grid As UltraGrid = MainWindowTests.Find(Of UltraGrid)(Screen, "gridProperty")
+            Dim Row As UltraGridRow = Assert.Single(Grid.Rows.Cast(Of UltraGridRow))
+            Assert.Equal("SHEET " & Holder.LastName, CStr(Row.Cells("ItemDescription").Value))
+            ' Return is confirmed (with more than one inventory location, the first is chosen).
+            Row.Selected = True
+            Window.OnDialog = Function(f As Form)
+                                  If Not TypeOf f Is frmPickInventory Then Return ResidentBillingScreenTests.AnswerYes(f, Seen)
+                                  MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(f, "cmbInventoryLocations").SelectedIndex = 0
+                                  MainWindowTests.Find(Of Button)(f, "cmdOK").PerformClick()
+                                  Return True
+                              End Function
+            Window.Watch(Sub() MainWindowTests.Find(Of Button)(Screen, "btnReturnProperty").PerformClick())
+            Assert.Equal({"Are you sure you want to Return this property to inventory?"}, Seen)
+            Assert.Empty(Grid.Rows.Cast(Of UltraGridRow))
+            For Each Resident As FinancialEntity In {Holder, Other}
+                Dim Held As New ResidentPropertyList
+                Held.DBFind(True, ResidentPropertyList.DBFindEnum.ByEntityIDActive, Resident.EntityID)
+                Assert.Equal(If(Resident Is Holder, 0, 1), Held.Count)
+            Next
+        Finally
+            ' The return's receipt, printed where the options say, has no printer here.
+            For Each Popup As frmMsgPopup In Application.OpenForms.OfType(Of frmMsgPopup).ToArray
+                Popup.Close()
+            Next
+            Window.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The Property tab's Assign issues a group's stock, what no resident holds: with the group's
+    ''' only item held by another resident, it says there is not enough and moves nothing.
+    ''' </summary>
+    <Fact>
+    Public Sub AssigningAGroupWhoseItemsAreAllHeldSaysThereIsNotEnough()
+        Dim Locations As New FinancialEntityList
+        Locations.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory)
+        If Locations.Count = 0 Then OpenSite.OpenEntity("Property Room", FinancialEntity.EntityGroupEnum.Inventory, 0)
+        Locations.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory)
+        Dim Location As FinancialEntity = Locations.Cast(Of FinancialEntity).First(Function(l) l.IsActive)
+        Dim Group As PropertyGroup = NewGroup()
+        Dim Holder As FinancialEntity = OpenSite.OpenEntity("PSH" & Unique(), FinancialEntity.EntityGroupEnum.Resident, 0)
+        Dim Taker As FinancialEntity = OpenSite.OpenEntity("PST" & Unique(), FinancialEntity.EntityGroupEnum.Resident, 0)
+        Holder.CreateProperty("RADIO " & Holder.LastName, 2500, CInt(Group.PropertyGroupID), Now, "", "", "", "", "", InventoryLocationEntityID:=CInt(Location.EntityID))
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Try
+            Dim Screen As ucInmate = ResidentBillingScreenTests.OpenResidentScreen(Window)
+            Choose(Screen, Taker)
+            Dim Tabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = MainWindowTests.Find(Of Infragistics.Win.UltraWinTabControl.UltraTabControl)(Screen, "UltraTabControl1")
+            Tabs.SelectedTab = Tabs.Tabs("Property")
+            ' One of the group at the item's location; the dialog closes itself after its Save.
+            Dim Saved As Boolean = False
+            Window.OnDialog = Function(f As Form)
+                                  If Not TypeOf f Is frmPropertyAssignment Then Return ReportScreenTests.Record(Seen)(f)
+                                  Dim Groups As UltraGrid = MainWindowTests.Find(Of UltraGrid)(f, "gridPropertyGroups")
+                                  If Saved OrElse Groups.Rows.Count = 0 Then Return True
+                                  Saved = True
+                                  Dim Places As Infragistics.Win.UltraWinEditors.UltraComboEditor = MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(f, "cmbInventoryLocation")
+                                  Places.SelectedItem = Places.Items.Cast(Of Infragistics.Win.ValueListItem).Single(Function(i) CType(i.DataValue, FinancialEntity).EntityID = Location.EntityID)
+                                  Groups.Rows.Cast(Of UltraGridRow).Single(Function(r) CInt(r.Cells("PropertyGroupID").Value) = Group.PropertyGroupID).Cells("Qty").Value = 1
+                                  Dim Save As Button = MainWindowTests.Find(Of Button)(f, "cmdSave")
+                                  f.BeginInvoke(New Action(AddressOf Save.PerformClick))
+                                  Return True
+                              End Function
+            Window.Watch(Sub() MainWindowTests.Find(Of Button)(Screen, "btnAssignProperty").PerformClick())
+            Assert.True(Saved)
+            Assert.Single(Seen.Where(Function(m) m.Contains("There is not enough inventory to issue: " & Group.GroupName)))
+            Dim Held As New ResidentPropertyList
+            Held.DBFind(True, ResidentPropertyList.DBFindEnum.ByEntityIDActive, Holder.EntityID)
+            Assert.Equal(1, Held.Count)
+            Held.DBFind(True, ResidentPropertyList.DBFindEnum.ByEntityIDActive, Taker.EntityID)
+            Assert.Equal(0, Held.Count)
         Finally
             Window.Close()
         End Try
