@@ -1258,7 +1258,7 @@ Public Class rptAgreementForm
   Private Sub PageHeader_Format(ByVal sender As Object, ByVal e As EventArgs) Handles PageHeader.Format
 
     ' update the header file format to match the page not compiling it in the images will grab the template at 600 dpi which is huge
-    If _HeaderFile.Trim.Length > 0 Then
+    If _HeaderFile IsNot Nothing AndAlso _HeaderFile.Trim.Length > 0 Then
       Try
         ' Load reads the stream to its end, so it is rewound after each page. Without the rewind,
         ' later pages would load an empty header.

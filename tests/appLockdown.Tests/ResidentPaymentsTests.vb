@@ -5,7 +5,7 @@ Imports Infragistics.Win.UltraWinGrid
 ''' <summary>
 ''' A resident's scheduled money on the resident account screen: recurring payments made with the
 ''' Payments tab's New and posted by the daily run (F4 on the main window), and a released
-''' resident's payment plan made with Plan Agreement Form and its contact dialog, and the pay stub
+''' resident's payment plan made with Plan Agreement Form and its contact dialog, printed and viewed, and the pay stub
 ''' of a payroll payment chosen in the resident's transactions.
 ''' </summary>
 <Collection("Program")>
@@ -98,6 +98,24 @@ Public Class ResidentPaymentsTests
             Dim Address As New ContactList
             Address.DBFind(ContactList.DBFindEnum.ByID, Plan.InmateContactID)
             Assert.Equal("12 Main St", Address.Item(0).HomeStreet)
+            ' The agreement's print job started at the save (its only notice is of the printer this
+            ' machine lacks), and View Plan shows it with the resident, the amounts and his address.
+            For Each Popup As frmMsgPopup In Application.OpenForms.OfType(Of frmMsgPopup).ToArray
+                Assert.Contains("No printers are installed", Popup.Message)
+                Popup.Close()
+            Next
+            Window.OnDialog = Function(f As Form)
+                                  If Not TypeOf f Is frmPaymentPlanTasks Then Return ReportScreenTests.Record(Messages)(f)
+                                  Dim View As Button = MainWindowTests.Find(Of Button)(f, "cmdViewPlan")
+                                  f.BeginInvoke(New Action(AddressOf View.PerformClick))
+                                  Return True
+                              End Function
+            Window.Watch(Sub() ScreenEntries.ClickItem(Screen, MainWindowTests.Find(Of UltraExplorerBar)(Screen, "UltraExplorerBar1"), "Plan Agreement Form"))
+            Dim Viewer As ucReportViewer = Assert.IsType(Of ucReportViewer)(Window.TopScreen())
+            Dim Text As String = String.Join(" ", MainWindowTests.Find(Of GrapeCity.ActiveReports.Viewer.Win.Viewer)(Viewer, "Viewer1").Document.Pages.Select(Function(Page) Page.GetText()))
+            For Each Part As String In {Resident.LastName, "10.00", "40.00", "12 Main St", "Springfield"}
+                Assert.True(Text.Contains(Part), Part & " not in: " & Text)
+            Next
         Finally
             Window.Close()
         End Try
