@@ -201,6 +201,7 @@ Public Class frmPaymentPlanTasks
         Dim f As New frmPlanAgreement
         f.Resident = _Resident
         r = f.ShowDialog(Me)
+        f.Dispose()
 
         If r = Windows.Forms.DialogResult.OK Then
             LoadPaymentPlanCombo()
@@ -305,6 +306,7 @@ Public Class frmPaymentPlanTasks
                 f.Resident = _Resident
                 f.PaymentPlan = _SelectedPlan
                 r = f.ShowDialog(Me)
+                f.Dispose()
 
                 If r = Windows.Forms.DialogResult.OK Then
                     LoadPaymentPlanCombo()

@@ -348,6 +348,7 @@ Public Class frmPlanAgreement
         frm.Mode = frmShortContactEdit.EntryMode.Resident
 
         objResult = frm.ShowDialog(Me)
+        frm.Dispose()
 
         If objResult = Windows.Forms.DialogResult.OK Then
             _ResidentContacts.DBFind(ContactList.DBFindEnum.ByEntityID, _Resident.EntityID, Contact.ContactType.Primary)
@@ -379,6 +380,7 @@ Public Class frmPlanAgreement
         frm.Mode = frmShortContactEdit.EntryMode.Resident
 
         objResult = frm.ShowDialog(Me)
+        frm.Dispose()
 
         If objResult = Windows.Forms.DialogResult.OK Then
             _ResidentContacts.DBFind(ContactList.DBFindEnum.ByEntityID, _Resident.EntityID, Contact.ContactType.Primary)
@@ -419,6 +421,7 @@ Public Class frmPlanAgreement
         frm.Mode = frmShortContactEdit.EntryMode.Resident
 
         objResult = frm.ShowDialog(Me)
+        frm.Dispose()
 
         If objResult = Windows.Forms.DialogResult.OK Then
             _EmployerContacts.DBFind(ContactList.DBFindEnum.ByEntityID, _Resident.EntityID, Contact.ContactType.ResidentEmployer)
@@ -445,6 +448,7 @@ Public Class frmPlanAgreement
         frm.Mode = frmShortContactEdit.EntryMode.Resident
 
         objResult = frm.ShowDialog(Me)
+        frm.Dispose()
 
         If objResult = Windows.Forms.DialogResult.OK Then
             _EmployerContacts.DBFind(ContactList.DBFindEnum.ByEntityID, _Resident.EntityID, Contact.ContactType.ResidentEmployer)

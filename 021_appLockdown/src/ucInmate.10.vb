@@ -263,6 +263,7 @@ Partial Public Class ucInmate
         If tmpPay.ShowDialog() = DialogResult.OK Then
             DisplayPayments()
         End If
+        tmpPay.Dispose()
     End Sub
 
 #Region "Property Tab"
@@ -511,6 +512,7 @@ Partial Public Class ucInmate
                             EditTrigger.DBUpdate()
                             Call DisplayPayments()
                         End If
+                        DisableRecurringTransaction.Dispose()
                     Else
                         MessageBox.Show("This payment was created at a different facility.  Contact someone at that facility or an Administrator to edit it.")
                         Exit Sub

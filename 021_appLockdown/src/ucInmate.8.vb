@@ -2198,6 +2198,7 @@ Partial Public Class ucInmate
                                 Dim paymentPlans As New frmPaymentPlanTasks
                                 paymentPlans.Resident = _Inmate
                                 paymentPlans.ShowDialog(Me)
+                                paymentPlans.Dispose()
                                 DisplayInmateInfo()
                             Else
                                 MsgBox("The resident does not currently have any debt on their account.", MsgBoxStyle.Exclamation)

@@ -294,37 +294,50 @@ Public Class JobResultTests
     ''' <summary>
     ''' Under Mono a message box shown over a dialog stays owned by it; the dialog left to the
     ''' finalizer then lays itself out on the finalizer thread with fonts already finalized, and
-    ''' the process ends. Users and the resident screen's Receive Money each show one (saving
-    ''' nothing) and are closed; the collections after them leave the program running.
+    ''' the process ends. Users, the resident screen's Receive Money, a new recurring payment and a
+    ''' released resident's new payment plan each show one (saving nothing) and are closed; the
+    ''' collections after them leave the program running.
     ''' </summary>
     <Fact>
     Public Sub DialogsThatShowedAMessageAreNotLeftToTheFinalizer()
         Dim Resident As FinancialEntity = OpenSite.OpenEntity("FIN" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 1000)
+        Dim Released As FinancialEntity = OpenSite.OpenEntity("FIP" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 0)
+        Dim Fund As FinancialEntity = OpenSite.OpenEntity("FIF" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.SiteFund, 0)
+        Released.BillInternal(Nothing, Fund, 4000, "Medical", Transaction.BillTypeEnum.SalesFees, CInt(OpenSite.Bank.BankAccountID), 0, Date.Now, Date.Now)
+        Released.CloseEntity()
         Dim MainForm As Form1 = OptionsScreensTests.OpenMainWindow()
         Dim Seen As New List(Of String)
-        ' Save is pressed on the dialog once; its message is answered, then the dialog is closed.
-        Dim Saved As Boolean = False
+        ' On the dialog on top, Save (New on the plan tasks) is pressed once; its message is
+        ' answered, then the dialog is closed. Pressed dialogs are noted without keeping them.
+        Dim Pressed As New Runtime.CompilerServices.ConditionalWeakTable(Of Form, Object)
         Dim Watch As New Timer With {.Interval = 200}
         AddHandler Watch.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
-                                       If f Is MainForm OrElse Not f.Visible OrElse Not f.Modal OrElse TypeOf f Is frmFade Then Continue For
-                                       If f.GetType.Name = "MessageBoxForm" Then
-                                           Seen.Add(f.Text)
-                                           f.Close()
-                                       ElseIf Not Saved Then
-                                           Saved = True
-                                           Dim Save As Button = MainWindowTests.Find(Of Button)(f, "cmdSave")
-                                           f.BeginInvoke(New Action(AddressOf Save.PerformClick))
-                                       Else
-                                           f.Close()
-                                       End If
-                                   Next
+                                   Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(o) o IsNot MainForm AndAlso o.Visible AndAlso o.Modal AndAlso Not TypeOf o Is frmFade)
+                                   Dim Mark As Object = Nothing
+                                   If f Is Nothing Then
+                                   ElseIf f.GetType.Name = "MessageBoxForm" Then
+                                       Seen.Add(f.Text)
+                                       f.Close()
+                                   ElseIf Not Pressed.TryGetValue(f, Mark) Then
+                                       Pressed.Add(f, Nothing)
+                                       Dim Press As Button = MainWindowTests.Find(Of Button)(f, If(TypeOf f Is frmPaymentPlanTasks, "cmdNew", "cmdSave"))
+                                       f.BeginInvoke(New Action(AddressOf Press.PerformClick))
+                                   Else
+                                       f.Close()
+                                   End If
                                End Sub
         Watch.Start()
         Try
             ReportScreenTests.ClickMenu(MainForm, "Users")
-            Saved = False
             MainForm.InmateAdd(Resident, True, Nothing, False, False, True, frmAdd.PaymentTasks.Deposit)
+            ScreenEntries.ClickItem(MainForm, MainWindowTests.Find(Of UltraExplorerBar)(MainForm, "UltraExplorerBar1"), "EditInmate")
+            Dim Screen As ucInmate = MainForm.Controls.Find("MainPanel", True).Single().Controls.OfType(Of ucInmate).Single()
+            Handler(Screen, "UcInmateFindDropdown1_InmateSelected", {Released, True})
+            Dim Tasks As UltraExplorerBar = MainWindowTests.Find(Of UltraExplorerBar)(Screen, "UltraExplorerBar1")
+            ScreenEntries.ClickItem(Screen, Tasks, "Payments")
+            MainWindowTests.Find(Of Button)(Screen, "cmdNewPayment").PerformClick()
+            ScreenEntries.ClickItem(Screen, Tasks, "Plan Agreement Form")
+            MainForm.DisplayStack.CloseScreen()
             For i As Integer = 1 To 3
                 GC.Collect()
                 GC.WaitForPendingFinalizers()
@@ -334,7 +347,7 @@ Public Class JobResultTests
             Watch.Stop()
             OptionsScreensTests.CloseMainWindow(MainForm)
         End Try
-        Assert.Equal({"No User to Save", "No Amount"}, Seen)
+        Assert.Equal({"No User to Save", "No Amount", "No Fund Selected", "Invalid Data", "Missing/Invalid Data"}, Seen)
     End Sub
 
     <Fact>
