@@ -263,6 +263,7 @@ Partial Public Class ucInmate
         If tmpPay.ShowDialog() = DialogResult.OK Then
             DisplayPayments()
         End If
+        tmpPay.Dispose()
     End Sub
 
 #Region "Property Tab"
@@ -433,7 +434,7 @@ Partial Public Class ucInmate
     Private Sub LoadProperty(Optional ByVal SelectedGUIDReference As String = "")
         Dim res As New ResidentPropertyList
         If lblView.Text = ViewActivePropertyMenu Then
-            res.DBFind(True, ResidentPropertyList.DBFindEnum.AllActive, _Inmate.EntityID, 0, 0)
+            res.DBFind(True, ResidentPropertyList.DBFindEnum.ByEntityIDActive, _Inmate.EntityID, 0, 0)
         ElseIf lblView.Text = ViewRetiredPropertyMenu Then
             res.DBFind(True, ResidentPropertyList.DBFindEnum.ByEntityIDRetired, _Inmate.EntityID, 0, 0)
         ElseIf lblView.Text = ViewReleasedPropertyMenu Then
@@ -511,6 +512,7 @@ Partial Public Class ucInmate
                             EditTrigger.DBUpdate()
                             Call DisplayPayments()
                         End If
+                        DisableRecurringTransaction.Dispose()
                     Else
                         MessageBox.Show("This payment was created at a different facility.  Contact someone at that facility or an Administrator to edit it.")
                         Exit Sub
