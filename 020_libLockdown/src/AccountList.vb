@@ -1145,7 +1145,9 @@ Public Class AccountList
             ' VB's & turns an enum into its number, so this filter reads, for example,
             ' "AccountNumber = 1900 AND SubAccountKey = 42".
             Globals.GlobalSettings.AccountCache.CopyInto(_ds, "AccountNumber = " & AccountList.AccountType.ASSET_INVENTORY & SubAccountCriteria & EntityIDCriteria)
-            Globals.GlobalSettings.AccountCache.CopyInto(_ds, "AccountNumber = " & AccountList.AccountType.INVENTORY_QTY_CUSTOMER_SALES & SubAccountCriteria)
+            ' Customer-sales accounts are Inventory-type, so the first pass copied those at the
+            ' location already; a second copy of a row breaks the AccountID key.
+            Globals.GlobalSettings.AccountCache.CopyInto(_ds, "AccountNumber = " & AccountList.AccountType.INVENTORY_QTY_CUSTOMER_SALES & SubAccountCriteria & " AND NOT (Type = " & Account.AccountType.Inventory & EntityIDCriteria & ")")
 
         End If
 

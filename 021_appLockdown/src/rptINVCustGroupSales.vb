@@ -67,7 +67,7 @@ Public Class rptINVCustGroupSales
             _InvoiceDetails.Clear()
             For Each Order As libLockdown.Transaction In _Invoices
 
-                _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.ByTransactionID, Order.TransactionID)
+                _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.InventorySaleDetailsByTransactionID, Order.TransactionID)
             Next
 
             Products.DBFind(True, ProductList.DBFindEnum.All, 0)

@@ -75,7 +75,7 @@ Public Class rptINVCustInvoiceProdGroup
 			_InvoiceDetails.Clear()
 
 			For Each oTransaction In _Invoices
-				_InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.ByTransactionID, oTransaction.TransactionID)
+				_InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.InventorySaleDetailsByTransactionID, oTransaction.TransactionID)
 			Next
 
 			_ProductGroups.DBFind(ProductGroupList.DBFindEnum.All, 0)

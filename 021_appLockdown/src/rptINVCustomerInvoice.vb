@@ -1759,11 +1759,11 @@ Public Class rptINVCustomerInvoice
             'DBFind the same activity details shown in the activity grid
             If Invoices(CInt(_iIndex)).DatePosted < Globals.GlobalSettings.UserOptions.Version5UpgradeDate Then
                 ' Invoices posted before the upgrade date load their details by transaction ID.
-                ' Later ones load by sort sequence and fall back to transaction ID when that
-                ' returns nothing.
+                ' Later ones load their sale lines (not the resident lines those sum) and fall
+                ' back to transaction ID when that returns nothing.
                 _Details.DBFind(True, InventoryDetailList.DBFindEnum.ByTransactionID, Invoices(CInt(_iIndex)).TransactionID)
             Else
-                _Details.DBFind(True, InventoryDetailList.DBFindEnum.ByTransactionID, Invoices(CInt(_iIndex)).TransactionID)
+                _Details.DBFind(True, InventoryDetailList.DBFindEnum.InventorySaleDetailsByTransactionID, Invoices(CInt(_iIndex)).TransactionID)
                 If _Details.Count < 1 Then _Details.DBFind(True, InventoryDetailList.DBFindEnum.ByTransactionID, Invoices(CInt(_iIndex)).TransactionID)
             End If
 

@@ -232,12 +232,12 @@ Public Class rptINVMasterInvoice
 			For Each _Invoice In _Invoices
 
 				' Invoices posted before the upgrade date are read by transaction key. Later ones
-				' are read by order transaction ID, falling back to transaction key when that
-				' finds nothing.
+				' are read by their sale lines (not the resident lines those sum), falling back to
+				' transaction key when that finds nothing.
 				If _Invoice.DatePosted < libLockdown.Globals.GlobalSettings.UserOptions.Version5UpgradeDate Then
 					_InventoryDetails.DBFind(True, libLockdown.InventoryDetailList.DBFindEnum.ByTransactionID, _Invoice.TransactionID)
 				Else
-					_InventoryDetails.DBFind(True, libLockdown.InventoryDetailList.DBFindEnum.ByTransactionID, _Invoice.TransactionID)
+					_InventoryDetails.DBFind(True, libLockdown.InventoryDetailList.DBFindEnum.InventorySaleDetailsByTransactionID, _Invoice.TransactionID)
 					If _InventoryDetails.Count < 1 Then
 						_InventoryDetails.DBFind(True, libLockdown.InventoryDetailList.DBFindEnum.ByTransactionID, _Invoice.TransactionID)
 					End If

@@ -766,7 +766,7 @@ Public Class rptINVPeriodInvoiceList
         If _InvoicesEnumerator.MoveNext() Then
             eArgs.EOF = False
             _Invoice = _InvoicesEnumerator.Current
-            _InventoryDetails.DBFind(True, libLockdown.InventoryDetailList.DBFindEnum.ByTransactionID, _Invoice.TransactionID)
+            _InventoryDetails.DBFind(True, libLockdown.InventoryDetailList.DBFindEnum.InventorySaleDetailsByTransactionID, _Invoice.TransactionID)
         Else
             eArgs.EOF = True
         End If

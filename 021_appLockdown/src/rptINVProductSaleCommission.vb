@@ -130,10 +130,10 @@ Public Class rptINVProductSaleCommission
 
         For Each nct In NonCollectTransactions
             If Not nct.IsVoided Then
-                _NonCollectInventoryDetails.DBFind(False, libLockdown.InventoryDetailList.DBFindEnum.ByTransactionID, nct.TransactionID)
+                _NonCollectInventoryDetails.DBFind(False, libLockdown.InventoryDetailList.DBFindEnum.InventorySaleDetailsByTransactionID, nct.TransactionID)
                 ' The count is compared with the count after the previous transaction. The
-                ' fallback query therefore runs only when the inline lookup added no rows for this
-                ' transaction.
+                ' fallback query therefore runs only when the sale-line lookup added no rows for
+                ' this transaction.
                 If _NonCollectInventoryDetails.Count = previous Then
                     _NonCollectInventoryDetails.DBFind(False, libLockdown.InventoryDetailList.DBFindEnum.ByTransactionID, nct.TransactionID)
                 End If
@@ -150,7 +150,7 @@ Public Class rptINVProductSaleCommission
 
         For Each ct In CollectTransactions
             If Not ct.IsVoided Then
-                _CollectInventoryDetails.DBFind(False, libLockdown.InventoryDetailList.DBFindEnum.ByTransactionID, ct.TransactionID)
+                _CollectInventoryDetails.DBFind(False, libLockdown.InventoryDetailList.DBFindEnum.InventorySaleDetailsByTransactionID, ct.TransactionID)
                 If _CollectInventoryDetails.Count = previous Then
                     _CollectInventoryDetails.DBFind(False, libLockdown.InventoryDetailList.DBFindEnum.ByTransactionID, ct.TransactionID)
                 End If

@@ -53,57 +53,71 @@ Public Class OrderVerifyTests
     End Sub
 
     ''' <summary>
+    ''' On a warehouse, a customer (code Tag, TF orders taken from Folder) with its price list, and two
+    ''' products priced on it only ($2.40 and $1.15; order codes Code and Code + 1), each with 10 in
+    ''' stock at the warehouse and the UPC Tag & 0 or Tag & 1.
+    ''' </summary>
+    Private Shared Function NewImportingCustomer(ByVal Tag As String, ByVal Folder As String, ByRef Code As Integer) As FinancialEntity
+        If Globals.GlobalSettings.InventoryLocations.Count = 0 Then OpenSite.OpenEntity("Main Warehouse", FinancialEntity.EntityGroupEnum.Inventory, 0)
+        Globals.GlobalSettings.LoadSiteProducts()
+        Dim Location As FinancialEntity = Globals.GlobalSettings.InventoryLocations(0)
+        ' The customer with its price list, import format and folder.
+        Dim Prices As New PriceList With {.Name = "North " & Tag, .MarkupMethod = PriceList.MarkupMethodEnum.Manual, .IsActive = True}
+        Prices.DBNew()
+        Dim Customer As FinancialEntity = OpenSite.OpenEntity("NORTH COUNTY JAIL " & Tag, FinancialEntity.EntityGroupEnum.CustomerSite, 0)
+        Dim Detail As New CustomerDetail With {.EntityID = Customer.EntityID, .PriceListID = Prices.PriceListID, .Code = Tag, .ImportFormat = TFOrderIO.OrderFormatEnum.TFFormat, .ImportFolder = Folder}
+        Detail.DBNew()
+        ' Two products priced on the list only, in the site's first product group, stocked at the
+        ' warehouse, each with its UPC.
+        Code = CommissaryCycleTests.FreeCode(2)
+        Dim Stock As New InventoryDetailList
+        For i As Integer = 0 To 1
+            Dim p As Product = New ProductList().NewProduct
+            p.OrderCode = Code + i
+            p.ShortDescription = {"SOAP ", "COMB "}(i) & Tag
+            p.IsActive = True
+            p.GroupID = Globals.GlobalSettings.SiteProductGroups(0).GroupID
+            p.DBNew()
+            Dim Price As New ProductPrice With {.PriceListID = Prices.PriceListID, .ProductID = p.ProductID, .ResidentPrice = {240, 115}(i), .IsActive = True}
+            Price.DBNew()
+            Dim ip As InventoryProduct = New InventoryProductList().NewInventoryProduct
+            ip.ProductID = p.ProductID
+            ip.InventoryID = Location.EntityID
+            ip.DBNew()
+            Dim UPC As ProductUPC = New ProductUPCList().NewProductUPC
+            UPC.UPC = Tag & i
+            UPC.ProductID = p.ProductID
+            UPC.DBNew()
+            Dim d As InventoryDetail = Stock.NewInventoryDetail
+            d.ProductID = p.ProductID
+            d.ProductOrderCode = p.OrderCode
+            d.UnitsReceived = 10
+        Next
+        Stock.InventoryAdjustment(Transaction.InventoryAdjustType.iatIncBeg, Globals.GlobalSettings.Database, Nothing, Location, 0, "", Now, Now, "", 0, 0)
+        Globals.GlobalSettings.LoadSiteProducts()
+        Globals.GlobalSettings.LoadCustomerSites()
+        Return Customer
+    End Function
+
+    ''' <summary>
     ''' On a warehouse: a customer's order file in the TF layout (two residents, written as the
     ''' site's invoice export writes them), taken from the customer's import folder by the service's
     ''' automatic order import, becomes a posted order at the customer's prices that holds both
-    ''' residents with their lines, and a file with a line of quantity 0 goes to Failures; Verify
+    ''' residents with their lines, and a file with a line of quantity 0 goes to Failures; a second
+    ''' order for a product already sold posts too; Verify
     ''' Orders loads one resident's order by its number, takes the products' UPC scans, and Done
     ''' marks it verified.
     ''' </summary>
     <Fact>
     Public Sub AnImportedCustomerOrderHoldsItsResidentsAtTheCustomersPricesAndIsVerified()
-        If Globals.GlobalSettings.InventoryLocations.Count = 0 Then OpenSite.OpenEntity("Main Warehouse", FinancialEntity.EntityGroupEnum.Inventory, 0)
-        Globals.GlobalSettings.LoadSiteProducts()
-        Dim Location As FinancialEntity = Globals.GlobalSettings.InventoryLocations(0)
         Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
         Dim Folder As String = Path.Combine(Path.GetTempPath(), "orders" & Tag)
         Directory.CreateDirectory(Folder)
         Globals.GlobalSettings.UserOptions.IsWarehouse = True
         Dim Window As New ScreenEntries
         Try
-            ' The customer with its price list, import format and folder.
-            Dim Prices As New PriceList With {.Name = "North " & Tag, .MarkupMethod = PriceList.MarkupMethodEnum.Manual, .IsActive = True}
-            Prices.DBNew()
-            Dim Customer As FinancialEntity = OpenSite.OpenEntity("NORTH COUNTY JAIL " & Tag, FinancialEntity.EntityGroupEnum.CustomerSite, 0)
-            Dim Detail As New CustomerDetail With {.EntityID = Customer.EntityID, .PriceListID = Prices.PriceListID, .Code = Tag, .ImportFormat = TFOrderIO.OrderFormatEnum.TFFormat, .ImportFolder = Folder}
-            Detail.DBNew()
-            ' Two products priced on the list only, stocked at the warehouse, each with its UPC.
-            Dim Code As Integer = CommissaryCycleTests.FreeCode(2)
-            Dim Stock As New InventoryDetailList
-            For i As Integer = 0 To 1
-                Dim p As Product = New ProductList().NewProduct
-                p.OrderCode = Code + i
-                p.ShortDescription = {"SOAP ", "COMB "}(i) & Tag
-                p.IsActive = True
-                p.DBNew()
-                Dim Price As New ProductPrice With {.PriceListID = Prices.PriceListID, .ProductID = p.ProductID, .ResidentPrice = {240, 115}(i), .IsActive = True}
-                Price.DBNew()
-                Dim ip As InventoryProduct = New InventoryProductList().NewInventoryProduct
-                ip.ProductID = p.ProductID
-                ip.InventoryID = Location.EntityID
-                ip.DBNew()
-                Dim UPC As ProductUPC = New ProductUPCList().NewProductUPC
-                UPC.UPC = Tag & i
-                UPC.ProductID = p.ProductID
-                UPC.DBNew()
-                Dim d As InventoryDetail = Stock.NewInventoryDetail
-                d.ProductID = p.ProductID
-                d.ProductOrderCode = p.OrderCode
-                d.UnitsReceived = 10
-            Next
-            Stock.InventoryAdjustment(Transaction.InventoryAdjustType.iatIncBeg, Globals.GlobalSettings.Database, Nothing, Location, 0, "", Now, Now, "", 0, 0)
-            Globals.GlobalSettings.LoadSiteProducts()
-            Globals.GlobalSettings.LoadCustomerSites()
+            Dim Code As Integer
+            Dim Customer As FinancialEntity = NewImportingCustomer(Tag, Folder, Code)
 
             Dim Smith As String = ";SMITH;JOHN;;;A;12;;", Jones As String = ";JONES;MARK;;;B;7;;"
             File.WriteAllLines(Path.Combine(Folder, "Order5001.txt"), {"1;77;5001;31;" & Now.ToString("MM/dd/yyyy HH:mm:ss"),
@@ -123,6 +137,14 @@ Public Class OrderVerifyTests
             Assert.Equal({"40117 : SMITH,  JOHN A 12", "40118 : JONES,  MARK B 7"}, Residents.Cast(Of CustomerEntity).Select(Function(r) r.DisplayName & " " & r.DisplayLocation.Trim).OrderBy(Function(r) r))
             Dim ReceiptNumber As Long = Residents.Cast(Of CustomerEntity).Single(Function(r) r.SSNString = "40118").CustomerEntityID
 
+            ' A second order for a product the first one sold (its customer-sales account is then in
+            ' the account cache the posting loads) posts as well.
+            File.WriteAllLines(Path.Combine(Folder, "Order5003.txt"), {"1;77;5003;33;" & Now.ToString("MM/dd/yyyy HH:mm:ss"), "40119;" & Code & ";1;240;BROWN;TOM;;;C;3;;"})
+            Assert.Equal("", New AutomaticOrderImporter().ImportOrders())
+            Orders.DBFind(True, TransactionList.DBFindEnum.TransactionByGUIDReference, Customer.EntityID & "-5003")
+            Assert.True(Orders.Item(0).IsPosted)
+            Assert.Equal(240, CInt(Orders.Item(0).WriteAmount))
+
             ' Verify Orders: the resident's order by its number, each unit's UPC scanned, Done.
             Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Verify Orders"))
             Dim Screen As ucOrderVerify = DirectCast(Window.TopScreen(), ucOrderVerify)
@@ -139,6 +161,62 @@ Public Class OrderVerifyTests
             Dim Lines As New InventoryDetailList
             Lines.DBFind(True, InventoryDetailList.DBFindEnum.ByCustomerEntityID, ReceiptNumber)
             Assert.Equal({"1 1", "2 2"}, Lines.Cast(Of InventoryDetail).Select(Function(l) l.QtyOrdered & " " & l.QtyShipped).OrderBy(Function(l) l))
+        Finally
+            CommissaryCycleTests.CloseScreens(Window)
+            Window.Close()
+            Globals.GlobalSettings.UserOptions.IsWarehouse = False
+            Directory.Delete(Folder, True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' An imported order holds each resident's lines and, per product, a sale line that sums them.
+    ''' The reports that total a customer's orders (Customer › Invoices: Invoice, Group Sales, Group
+    ''' Product Sales; Period Invoices: Period Invoice List, Master Invoice; Sales Reports: Product
+    ''' Commissions) count the sale lines only, so each shows the $7.20 order once (not $14.40).
+    ''' </summary>
+    <Fact>
+    Public Sub TheCustomerOrderReportsTotalAnImportedOrderOnce()
+        Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+        Dim Folder As String = Path.Combine(Path.GetTempPath(), "orders" & Tag)
+        Directory.CreateDirectory(Folder)
+        Globals.GlobalSettings.UserOptions.IsWarehouse = True
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Dim Failed As New List(Of String)
+        Window.OnDialog = ReportScreenTests.Record(Seen)
+        Try
+            Dim Code As Integer
+            Dim Customer As FinancialEntity = NewImportingCustomer(Tag, Folder, Code)
+            File.WriteAllLines(Path.Combine(Folder, "Order6001.txt"), {"1;77;6001;31;" & Now.ToString("MM/dd/yyyy HH:mm:ss"), "40117;" & Code & ";2;480;SMITH;JOHN;;;A;12;;", "40118;" & Code & ";1;240;JONES;MARK;;;B;7;;"})
+            Assert.Equal("", New AutomaticOrderImporter().ImportOrders())
+            Dim Orders As New TransactionList
+            Orders.DBFind(True, TransactionList.DBFindEnum.TransactionByGUIDReference, Customer.EntityID & "-6001")
+
+            ' menu key | check box of the report; the screen's invoice or customer is the order's.
+            For Each Entry As String In {"CustomerOrderReports|chkInvoice", "CustomerOrderReports|chkGroupSales", "CustomerOrderReports|chkGroupSalesProducts",
+                                         "Period Invoices|chkPeriodInvoiceList", "Period Invoices|chkMasterInvoice", "INVSalesReports|chkCommissions"}
+                Dim p As String() = Entry.Split("|"c)
+                Seen.Clear()
+                Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, p(0)))
+                Dim Screen As Control = Window.TopScreen()
+                For Each Combo As Infragistics.Win.UltraWinEditors.UltraComboEditor In {"cmbInvoices", "cmbCustomers"}.SelectMany(Function(n) Screen.Controls.Find(n, True)).OfType(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)()
+                    For i As Integer = 0 To Combo.Items.Count - 1
+                        Dim Value As Object = Combo.Items(i).DataValue
+                        If If(TypeOf Value Is FinancialEntity, DirectCast(Value, FinancialEntity).EntityID = Customer.EntityID, Equals(Value, Orders.Item(0).TransactionID)) Then Combo.SelectedIndex = i
+                    Next
+                Next
+                For Each Box As CheckBox In ReportScreenViewTests.Boxes(Screen)
+                    Box.Checked = Box.Name = p(1)
+                Next
+                Window.Watch(Sub() MainWindowTests.Find(Of Button)(Screen, "cmdView").PerformClick())
+                Dim Top As Control = Window.TopScreen()
+                Dim Text As String = String.Join(" ", Seen)
+                If TypeOf Top Is ucReportViewer Then Text &= String.Join(" ", MainWindowTests.Find(Of GrapeCity.ActiveReports.Viewer.Win.Viewer)(Top, "Viewer1").Document.Pages.Select(Function(Page) Page.GetText()))
+                If Not Text.Contains("$7.20") OrElse Text.Contains("$14.40") Then Failed.Add(Entry & ": [" & Text & "]")
+                CommissaryCycleTests.CloseScreens(Window)
+            Next
+            Assert.True(Failed.Count = 0, String.Join(vbLf, Failed))
         Finally
             CommissaryCycleTests.CloseScreens(Window)
             Window.Close()
