@@ -153,7 +153,7 @@ Partial Public Class LockdownService
                         NextTransfer = ft
                     End If
 
-                    If FileTransfer IsNot Nothing Then
+                    If NextTransfer IsNot Nothing Then
                         ' Marking the record Transferring with this station, user and time and saving
                         ' it with DBUpdate makes the claim visible to other stations before the
                         ' transfer starts.

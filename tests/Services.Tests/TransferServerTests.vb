@@ -98,4 +98,47 @@ Partial Public Class LockdownServiceTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' An upload the transfer server refuses (the site not yet registered) stays claimed by the
+    ''' service for its retry; two files queued after it are sent on the next ten-second tick.
+    ''' </summary>
+    <Fact>
+    Public Sub FilesQueuedAfterARefusedUploadAreSentOnTheNextTick()
+        _Fixture.LogIn()
+        Using Server As LockdownTransferService.LockdownTransferServer = TransferServer()
+            With Globals.GlobalSettings.UserOptions
+                .EmailSiteCode = 4952
+                .LockdownTransferEndpoint = Server.Url
+                .LockdownTransferAccessToken = Token
+                .WebserviceFileTransferEnabled = True
+                .WarehouseCode = "WH52"
+                .FileTransferEnabled = True
+            End With
+            Dim Transfers As New FileTransferList
+            Dim Mine = Function() As List(Of FileTransfer)
+                           Transfers.DBFind(True, FileTransferList.DBFindEnum.All, 0)
+                           Return Transfers.Cast(Of FileTransfer).Where(Function(t) t.FileName.Contains("Order52")).OrderBy(Function(t) t.FileName).ToList
+                       End Function
+            Try
+                For Each Name As String In {"AOrder52", "BOrder52", "COrder52"}
+                    File.WriteAllText(Path.Combine(_Fixture.SharedFolder, Name & ".txt"), Name)
+                    FileTransfer.SendFile(_Fixture.SharedFolder & "\" & Name & ".txt", "WH52", True, "4952")
+                    If Name = "AOrder52" Then
+                        Assert.True(WaitFor(Function() Mine().Single().Retries > 0))
+                        Server.Register("4952")
+                    End If
+                Next
+                Assert.True(WaitFor(Function() Mine().Skip(1).All(Function(t) t.Type = FileTransfer.FileTransferType.Complete)))
+                Assert.Equal({"BOrder52", "COrder52"}, Server.Files("WH52", "4952", "FromSite").Select(Function(f) Text.Encoding.ASCII.GetString(f.Content)).OrderBy(Function(s) s))
+            Finally
+                Globals.GlobalSettings.UserOptions.FileTransferEnabled = False
+                ' The refused upload is retried no more.
+                For Each t As FileTransfer In Mine().Take(1)
+                    t.Type = FileTransfer.FileTransferType.Failed
+                Next
+                Transfers.DBUpdate()
+            End Try
+        End Using
+    End Sub
+
 End Class
