@@ -125,11 +125,11 @@ Inherits TableCollectionBase(Of CreditReason)
                 db.AddSelectParameter("CreditReasonType", CreditReason.CreditReasonTypes.Imported, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
 
             ' These conditions sit in group 1, which is joined to the group 0 conditions with AND.
-            ' The four CreditType values are every kind whose name includes normal credit. The
+            ' Any of its four CreditType values matches: every kind whose name includes normal credit. The
             ' Mass and IXVELIO cases below follow the same pattern for their own credit kinds.
             ' Value gives the IsActive state to match.
             Case DBFindEnum.LocalActiveNormalCreditReasons
-                db.AddSelectGroup(1, 0, LogicalOperationEnum.AndOperation)
+                db.AddSelectGroup(1, 0, LogicalOperationEnum.OrOperation)
                 db.AddSelectParameter("IsActive", Value, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
                 db.AddSelectParameter("IsUpdated", 0, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
                 db.AddSelectParameter("CreditReasonType", CreditReason.CreditReasonTypes.Local, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
@@ -151,7 +151,7 @@ Inherits TableCollectionBase(Of CreditReason)
                 End Select
 
             Case DBFindEnum.LocalActiveMassCreditReasons
-                db.AddSelectGroup(1, 0, LogicalOperationEnum.AndOperation)
+                db.AddSelectGroup(1, 0, LogicalOperationEnum.OrOperation)
                 db.AddSelectParameter("IsActive", Value, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
                 db.AddSelectParameter("IsUpdated", 0, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
                 db.AddSelectParameter("CreditReasonType", CreditReason.CreditReasonTypes.Local, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
@@ -161,7 +161,7 @@ Inherits TableCollectionBase(Of CreditReason)
                 db.AddSelectParameter("CreditType", CreditReason.CreditTypes.NormalAndMassAndIXVELIOCredit, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 1)
 
             Case DBFindEnum.LocalActiveIXVELIOCreditReasons
-                db.AddSelectGroup(1, 0, LogicalOperationEnum.AndOperation)
+                db.AddSelectGroup(1, 0, LogicalOperationEnum.OrOperation)
                 db.AddSelectParameter("IsActive", Value, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
                 db.AddSelectParameter("IsUpdated", 0, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
                 db.AddSelectParameter("CreditReasonType", CreditReason.CreditReasonTypes.Local, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
@@ -171,7 +171,7 @@ Inherits TableCollectionBase(Of CreditReason)
                 db.AddSelectParameter("CreditType", CreditReason.CreditTypes.NormalAndMassAndIXVELIOCredit, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 1)
 
             Case DBFindEnum.ImportedActiveNormalCreditReasons
-                db.AddSelectGroup(1, 0, LogicalOperationEnum.AndOperation)
+                db.AddSelectGroup(1, 0, LogicalOperationEnum.OrOperation)
                 db.AddSelectParameter("IsActive", Value, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
                 db.AddSelectParameter("IsUpdated", 0, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
                 db.AddSelectParameter("CreditReasonType", CreditReason.CreditReasonTypes.Imported, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
@@ -181,7 +181,7 @@ Inherits TableCollectionBase(Of CreditReason)
                 db.AddSelectParameter("CreditType", CreditReason.CreditTypes.NormalAndMassAndIXVELIOCredit, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 1)
 
             Case DBFindEnum.ImportedActiveMassCreditReasons
-                db.AddSelectGroup(1, 0, LogicalOperationEnum.AndOperation)
+                db.AddSelectGroup(1, 0, LogicalOperationEnum.OrOperation)
                 db.AddSelectParameter("IsActive", Value, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
                 db.AddSelectParameter("IsUpdated", 0, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
                 db.AddSelectParameter("CreditReasonType", CreditReason.CreditReasonTypes.Imported, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
@@ -191,7 +191,7 @@ Inherits TableCollectionBase(Of CreditReason)
                 db.AddSelectParameter("CreditType", CreditReason.CreditTypes.NormalAndMassAndIXVELIOCredit, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 1)
 
             Case DBFindEnum.ImportedActiveIXVELIOCreditReasons
-                db.AddSelectGroup(1, 0, LogicalOperationEnum.AndOperation)
+                db.AddSelectGroup(1, 0, LogicalOperationEnum.OrOperation)
                 db.AddSelectParameter("IsActive", Value, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
                 db.AddSelectParameter("IsUpdated", 0, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)
                 db.AddSelectParameter("CreditReasonType", CreditReason.CreditReasonTypes.Imported, ParamTestEnum.equal, OrderCriteriaEnum.NONE, False, 0)

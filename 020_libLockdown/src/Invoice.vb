@@ -381,6 +381,8 @@ Public Class Invoice
             d.LineMessage = original.CreditLineMessage
             d.DateFinalized = DateFinalized
             d.CalculateTotals()
+            ' A credit whose reason credits inventory puts its units back where the onsite sale took them.
+            If IsOnsite AndAlso saleEntity IsNot Nothing AndAlso saleEntity.InventoryID > 0 AndAlso CreditReason.DoesCreditReasonCredit(original.CreditReason) Then InvoiceTransaction.InventorySaleItem(InvoiceTransaction, saleEntity.InventoryID, original.ProductID, -qty, d.SubTotalAmount, 0, "", DateFinalized, DateFinalized, "")
             original.QtyCredited += qty
             original.QtyPendingCredit = 0
             original.CreditInvoiceID = InvoiceID

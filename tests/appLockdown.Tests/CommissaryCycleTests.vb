@@ -129,8 +129,9 @@ Public Class CommissaryCycleTests
     ''' hand; two residents' orders entered on Edit Orders, the first posted as it is saved, the
     ''' second by Post, each become an invoice that bills the resident the total with tax, marks
     ''' the order's lines posted and takes the units out of stock; a credited line pays the
-    ''' resident back; Orders › Reports shows each invoice's lines, and Mass Credit offers the
-    ''' invoice.
+    ''' resident back and puts its units back in stock; Orders › Reports shows each invoice's
+    ''' lines; Mass Credit credits the other invoice's line for a reason that does not credit
+    ''' inventory: the resident is paid back, the stock stays.
     ''' </summary>
     <Fact>
     Public Sub StockIsBoughtReceivedAndSoldToResidentsWhoseOrdersArePostedAndCredited()
@@ -143,6 +144,7 @@ Public Class CommissaryCycleTests
         Dim Window As New ScreenEntries
         Dim Shown As New List(Of String)
         Dim PostNow As Boolean
+        Dim Missing As CreditReason = Nothing
         Try
             Window.OnDialog = Function(f As Form)
                                   Shown.Add(MessageOf(f))
@@ -219,7 +221,8 @@ Public Class CommissaryCycleTests
             Assert.Equal({Stocked(0) - 3, Stocked(1) - 1}, Goods.Products.Select(Function(p) Goods.OnHand(p)))
             CloseScreens(Window)
 
-            ' Orders › Credit Orders: one soap of the first resident's order credited, and posted.
+            ' Orders › Credit Orders: one soap of the first resident's order credited (no reason:
+            ' the units go back, as a new reason's Credit Inventory), and posted.
             Window.Watch(Sub()
                              ClickItem(Window, "Credit Orders")
                              Dim Screen As ucResidentOrders = DirectCast(Window.TopScreen(), ucResidentOrders)
@@ -230,6 +233,7 @@ Public Class CommissaryCycleTests
                              Handle(Screen, "cmdSend_Click")
                          End Sub)
             Assert.Equal(2000L - 665 + 270, CLng(Buyers(0).GetPrimaryAccountBalance))
+            Assert.Equal({Stocked(0) - 2, Stocked(1) - 1}, Goods.Products.Select(Function(p) Goods.OnHand(p)))
             CloseScreens(Window)
 
             ' Orders › Reports: each sale viewed with its residents' lines.
@@ -253,22 +257,60 @@ Public Class CommissaryCycleTests
             Next
             Assert.Contains(Goods.Products(1).ShortDescription, Texts(0))
             Assert.DoesNotContain(Goods.Products(1).ShortDescription, Texts(1))
-            ' Orders › Mass Credit offers the invoice posted by Post (the finalized one).
+            ' Orders › Mass Credit offers the invoice posted by Post (the finalized one): its soap
+            ' credited for a reason that does not credit inventory, confirmed, and posted on
+            ' Credit Orders.
+            Missing = New CreditReasonList().NewCreditReason
+            Missing.CodeDescription = "MISSING " & Goods.Vendor.Name
+            Missing.CreditReasonType = CreditReason.CreditReasonTypes.Local
+            Missing.CreditType = CreditReason.CreditTypes.NormalCredit
+            Missing.IsCreditInventory = False
+            Missing.DBNew()
             Dim Offered As New List(Of Long)
+            Dim Told As New List(Of String)
+            Dim Crediting As Boolean = False
             Window.OnDialog = Function(f As Form)
-                                  If Not TypeOf f Is frmMassCredit Then Return False
-                                  Dim Choices As Infragistics.Win.UltraWinEditors.UltraComboEditor = MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(f, "cmbInvoices")
-                                  Offered.AddRange(Enumerable.Range(0, Choices.Items.Count).Select(Function(i) CLng(Choices.Items(i).DataValue)))
-                                  f.Close()
-                                  Return True
+                                  If TypeOf f Is frmMassCredit Then
+                                      If Crediting Then Return True
+                                      Crediting = True
+                                      Dim Pick = Sub(Combo As String, Value As Long)
+                                                     Dim c As Infragistics.Win.UltraWinEditors.UltraComboEditor = MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(f, Combo)
+                                                     If Combo = "cmbInvoices" Then Offered.AddRange(Enumerable.Range(0, c.Items.Count).Select(Function(i) CLng(c.Items(i).DataValue)))
+                                                     c.SelectedIndex = Enumerable.Range(0, c.Items.Count).First(Function(i) CLng(c.Items(i).DataValue) = Value)
+                                                 End Sub
+                                      Try
+                                          Pick("cmbInvoices", Sales(1).InvoiceID)
+                                          Pick("cmbProducts", Goods.Products(0).ProductID)
+                                          Pick("cmbReason", Missing.CreditReasonID)
+                                          MainWindowTests.Find(Of Button)(f, "cmdOK").PerformClick()
+                                      Catch ex As Exception
+                                          Told.Add(ex.ToString)
+                                      End Try
+                                      If f.Visible Then f.Close()
+                                      Return True
+                                  End If
+                                  Told.Add(MessageOf(f))
+                                  Return FixMistakesTests.AnswerYes(f)
                               End Function
             Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Mass Credit"))
             Assert.Contains(Sales(1).InvoiceID, Offered)
+            Assert.True(Told.Any(Function(m) m.Contains("Credits Prepared")), String.Join(vbLf, Told))
+            Window.Watch(Sub()
+                             ClickItem(Window, "Credit Orders")
+                             Handle(Window.TopScreen(), "cmdSend_Click")
+                         End Sub)
+            Assert.Equal(2000L, CLng(Buyers(1).GetPrimaryAccountBalance))
+            Assert.Equal({Stocked(0) - 2, Stocked(1) - 1}, Goods.Products.Select(Function(p) Goods.OnHand(p)))
             Assert.Equal(2, Shown.Count)
         Finally
             CloseScreens(Window)
             Window.Close()
             Goods.Dispose()
+            ' The reason put away, so other credits need none.
+            If Missing IsNot Nothing Then
+                Missing.IsActive = False
+                Missing.DBUpdate()
+            End If
             Options.EnableOnsiteInventory = False
             Options.CommissaryPostingPrompt = False
         End Try
