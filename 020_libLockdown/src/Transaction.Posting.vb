@@ -173,7 +173,7 @@ Partial Public Class Transaction
         Bank.LoadAccounts()
         Dim Debit As Account = Bank.Accounts.Find(AccountList.AccountType.ASSET_CASH_IN_TRANSIT, Nothing, Nothing, Bank.LedgerReference, Bank.BankAccountID, True)
         Dim Credit As Account = Drawer.Accounts.Find(AccountList.AccountType.ASSET_CASH_DRAWER, Nothing, Nothing, Drawer.LedgerReference, Drawer.BankAccountID, True)
-        DBUpdateLedger(Database, Debit, Credit, WriteAmount, 0)
+        DBUpdateLedger(Database, Debit, Credit, ClrAmount, 0)
     End Sub
 
     ' ------------------------------------------------------------------------------------------------------------------------------------------------

@@ -89,6 +89,62 @@ Public Class BankingFundsTests
     End Sub
 
     ''' <summary>
+    ''' A drawer that took $60.00 counted at $59.50 on Banking › Cash Drawer, the mismatch answered
+    ''' Yes: the count and its over/short entry are written and the drawer reads $0.00; Make
+    ''' Deposit deposits the counted cash, so nothing stays in transit.
+    ''' </summary>
+    <Fact>
+    Public Sub ADrawerCountedShortReadsNothingAndItsDepositTakesTheCountedCash()
+        Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 6)
+        Dim Station As CashDrawer = Globals.GlobalSettings.CashDrawer
+        Dim Drawer As CashDrawer = NewDrawer("SHORT " & Tag, False)
+        Dim SavedCulture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Dim Window As ScreenEntries = Nothing
+        Try
+            Globals.GlobalSettings.CashDrawer = Drawer
+            OpenSite.OpenEntity("CDS" & Tag, FinancialEntity.EntityGroupEnum.Resident, 6000)
+            Window = New ScreenEntries
+            Dim Messages As New List(Of String)
+            Window.OnDialog = Function(f As Form) ResidentBillingScreenTests.AnswerYes(f, Messages)
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Cash Drawer"))
+            Dim Screen As ucCashDrawer = DirectCast(Window.TopScreen(), ucCashDrawer)
+            Assert.Equal("$60.00", MainWindowTests.Find(Of Control)(Screen, "lblExpected").Text)
+            Dim AddID As Long = CLng(MainWindowTests.Find(Of UltraGrid)(Screen, "gridTransactions").Rows.Cast(Of UltraGridRow).Single.Cells("TransactionID").Value)
+            MainWindowTests.Find(Of Control)(Screen, "txtCount").Text = "59.50"
+            Window.Watch(Sub() MainWindowTests.Find(Of Button)(Screen, "cmdCount").PerformClick())
+            Assert.Contains(Messages, Function(m) m.Contains("does not match"))
+            Assert.Equal("$0.00", MainWindowTests.Find(Of Control)(Screen, "lblExpected").Text)
+            Window.MainForm.DisplayStack.CloseScreen()
+            Dim Found As New TransactionList
+            Found.DBFind(True, TransactionList.DBFindEnum.TransactionByID, AddID)
+            Dim CountID As Long = Found(0).MoneyCountID
+            Found.DBFind(True, TransactionList.DBFindEnum.ByMoneyCountID, CountID)
+            Assert.Equal(50L, Found.Cast(Of Transaction).Single(Function(t) t.Type = Transaction.TransactionType.MoneyCountError).WriteAmount)
+
+            ' Make Deposit, anyone's drawers, all ticked: the count deposited, nothing in transit.
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Make Deposit"))
+            Dim Deposit As Control = Window.TopScreen()
+            Window.Watch(Sub()
+                             DirectCast(Deposit.GetType.GetField("_mnuAnyoneCashDrawer", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Deposit), MenuItem).PerformClick()
+                             MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraCheckEditor)(Deposit, "chkCheckAll").Checked = True
+                             MainWindowTests.Find(Of Button)(Deposit, "cmdSave").PerformClick()
+                         End Sub)
+            Found.DBFind(True, TransactionList.DBFindEnum.TransactionByID, CountID)
+            Assert.Equal(5950L, Found(0).ClrAmount)
+            Assert.True(Found(0).DepositID > 0)
+            Dim Banks As New BankAccountList
+            Banks.DBFind(BankAccountList.DBFindEnum.ByID, Drawer.BankAccountID)
+            Banks(0).LoadAccounts()
+            Assert.Equal(0L, Banks(0).CashInTransitAccount.Balance)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = SavedCulture
+            Globals.GlobalSettings.CashDrawer = Station
+            If Window IsNot Nothing Then Window.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Petty cash replenished with cash on Banking › Petty Cash, then counted on Petty Cash Count:
     ''' the count is saved and takes the receipt.
     ''' </summary>
