@@ -273,7 +273,7 @@ Partial Module modReports
         Dim Funds As New FinancialEntityList
         Funds.DBFind(True, FinancialEntityList.DBFindEnum.SiteFunds, 0)
         Dim Accounts As New AccountList
-        Accounts.DBFind(True, AccountList.DBFindEnum.AllByNumber, AccountList.AccountType.LIAB_RESIDENT_BALANCES)
+        Accounts.DBFind(True, AccountList.DBFindEnum.All, 0)
         Report.Accounts = Accounts
         Report.Funds = Funds
         ShowTitled(Destination, Report, "Fund Summary", PeriodSubTitle(StartDate, EndDate, BankAccountID))

@@ -90,6 +90,38 @@ Public Class ReportScreenViewTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Reports › ISBA › Fund Summary for today on the drawer's bank: a fund a resident paid $4.37
+    ''' today ends the day with it.
+    ''' </summary>
+    <Fact>
+    Public Sub TheISBAFundSummaryShowsAFundsBalance()
+        Dim Name As String = "FSM" & Guid.NewGuid.ToString("N").Substring(0, 6)
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity(Name, FinancialEntity.EntityGroupEnum.Resident, 1000)
+        Dim Fund As FinancialEntity = OpenSite.OpenEntity("F" & Name, FinancialEntity.EntityGroupEnum.SiteFund, 0)
+        Resident.BillInternal(Nothing, Fund, 437, "Haircut", Transaction.BillTypeEnum.SalesFees, CInt(OpenSite.Bank.BankAccountID), 0, Date.Now, Date.Now)
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Window.OnDialog = ReportScreenTests.Record(Seen)
+        Try
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "ISBA Reporting"))
+            Dim Screen As Control = Window.TopScreen()
+            For Each Box As CheckBox In Boxes(Screen)
+                Box.Checked = Box.Name = "chkFundSummary"
+            Next
+            Window.Watch(Sub() MainWindowTests.Find(Of Button)(Screen, "cmdView").PerformClick())
+            Assert.Empty(Seen)
+            Dim Text As String = String.Join(" ", MainWindowTests.Find(Of GrapeCity.ActiveReports.Viewer.Win.Viewer)(Window.TopScreen(), "Viewer1").Document.Pages.Select(Function(Page) Page.GetText()))
+            Assert.Contains(Fund.DisplayName, Text)
+            Assert.Contains("$4.37", Text)
+        Finally
+            While Window.MainForm.DisplayStack.IsDisplayActive
+                Window.MainForm.DisplayStack.CloseScreen()
+            End While
+            Window.Close()
+        End Try
+    End Sub
+
     Friend Shared Iterator Function Boxes(ByVal Parent As Control) As IEnumerable(Of CheckBox)
         For Each c As Control In Parent.Controls
             If TypeOf c Is CheckBox Then Yield DirectCast(c, CheckBox)
