@@ -35,6 +35,9 @@ Partial Public Class FinancialEntity
             Detail.DBNew()
             ' A check settlement takes the From account's check number, as a written check does.
             If SettlementType = Transaction.SettlementTypeEnum.Check Then GlobalSettings.UserOptions.SetLastCheckNumber(SettlementNumber, FromBankAccountID)
+            ' The bills hang under one DebitCredit entry, where the settlement report reads the
+            ' residents (its receipts stay the settlement's own children).
+            Dim Billed As Transaction = NewSettlementEntry(Transaction.TransactionType.DebitCredit, Settlement.TransactionID, 0, CreationDate)
             Dim Total As Long = 0
             For Each Entity As FinancialEntity In EntitiesToPay
                 Dim Amounts As ArrayList = CType(Balances(Entity.EntityID), ArrayList)
@@ -42,8 +45,12 @@ Partial Public Class FinancialEntity
                 For Slot As Integer = 0 To 2
                     Dim Amount As Long = CLng(CDec(Amounts(Slot)) * 100)
                     If Amount <= 0 Then Continue For
-                    Entity.BillInternal(Settlement, PayFromEntity, Amount, Comment, {Transaction.BillTypeEnum.PrimaryBalanceSettlement, Transaction.BillTypeEnum.SavingsMainSettlement, Transaction.BillTypeEnum.SavingsSecondSettlement}(Slot), FromBankAccountID, 0, CreationDate, CreationDate, "",
+                    Dim BillID As Long = Entity.BillInternal(Billed, PayFromEntity, Amount, Comment, {Transaction.BillTypeEnum.PrimaryBalanceSettlement, Transaction.BillTypeEnum.SavingsMainSettlement, Transaction.BillTypeEnum.SavingsSecondSettlement}(Slot), FromBankAccountID, 0, CreationDate, CreationDate, "",
                                         0, 0, 0, True, 0, True, True, Nothing, 0)
+                    ' The amount as the report reads it under the bill: the main balance a
+                    ' ManualAdjustment, a savings amount an OpeningCollected over its bucket's bill type.
+                    Dim Settled As Transaction = NewSettlementEntry(If(Slot = 0, Transaction.TransactionType.ManualAdjustment, Transaction.TransactionType.OpeningCollected), BillID, Amount, CreationDate)
+                    If Slot > 0 Then NewSettlementEntry(Transaction.TransactionType.OpeningCollected, Settled.TransactionID, 0, CreationDate, {Transaction.BillTypeEnum.SavingsMain, Transaction.BillTypeEnum.SavingsSecond}(Slot - 1))
                     Total += Amount
                 Next
             Next
@@ -55,6 +62,18 @@ Partial Public Class FinancialEntity
             GlobalSettings.Database.RollbackTransaction()
             Throw
         End Try
+    End Function
+
+    ''' <summary>
+    ''' An entry of a settlement that posts nothing (no entity's), under ParentID, for the
+    ''' settlement report to read.
+    ''' </summary>
+    Private Shared Function NewSettlementEntry(ByVal Type As Transaction.TransactionType, ByVal ParentID As Long, ByVal Amount As Long, ByVal PostDate As Date,
+                                               Optional ByVal BillType As Transaction.BillTypeEnum = Transaction.BillTypeEnum.SalesFees) As Transaction
+        Dim Entry As New Transaction With {.Type = Type, .ParentTransactionID = ParentID, .WriteAmount = Amount, .ClrAmount = Amount, .BillType = BillType,
+                                           .DateWritten = PostDate, .DatePosted = PostDate, .IsPosted = True}
+        Entry.DBNew(Nothing)
+        Return Entry
     End Function
 
     ''' <summary>

@@ -47,6 +47,7 @@ Partial Public Class Transaction
         Transaction.TransactionType.InventoryBackorderFillBuildKitItemVoid, _
         Transaction.TransactionType.SettlementVoid, _
         Transaction.TransactionType.SettlementSweepVoid, Transaction.TransactionType.SettlementReceiptVoid, _
+        Transaction.TransactionType.DebitCreditVoid, Transaction.TransactionType.OpeningCollectedVoid, Transaction.TransactionType.ManualAdjustmentVoid, _
         Transaction.TransactionType.ResidentMergeVoid, _
         Transaction.TransactionType.ACHVoid, Transaction.TransactionType.ACHDepositVoid, _
         Transaction.TransactionType.AutoTransactionWaiverVoid, _
@@ -308,6 +309,13 @@ Partial Public Class Transaction
             Return TransactionType.SettlementSweepVoid
         Case TransactionType.SettlementReceipt
             Return TransactionType.SettlementReceiptVoid
+        ' The entries a settlement writes for its report (CreateSettlement) are voided with it.
+        Case TransactionType.DebitCredit
+            Return TransactionType.DebitCreditVoid
+        Case TransactionType.OpeningCollected
+            Return TransactionType.OpeningCollectedVoid
+        Case TransactionType.ManualAdjustment
+            Return TransactionType.ManualAdjustmentVoid
         Case TransactionType.ACH
             Return TransactionType.ACHVoid
         Case TransactionType.CollectAllowanceAdd

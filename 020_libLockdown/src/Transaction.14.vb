@@ -561,8 +561,11 @@ Partial Public Class Transaction
         enumDebitAdjustment = 52800
         CreditSettlementReceipt = 52900
         DebitCredit = 53000
+        DebitCreditVoid = 53001
         OpeningCollected = 53100
+        OpeningCollectedVoid = 53101
         ManualAdjustment = 53200
+        ManualAdjustmentVoid = 53201
         CashDiscountGiven = 53300
         CashDiscountReceived = 53400
         CashDiscountGiven_POSDebit = 53500

@@ -79,7 +79,7 @@ Partial Public Class TransactionList
                 db.AddSelectParameter("OrigTransactionID", IDList, ParamTestEnum.InList)
 
             Case DBFindEnum.FindBySettlementID
-                ' The settlement (whose check is printed), then the bills it settled.
+                ' The settlement (whose check is printed), then its entries.
                 db.AddSelectGroup(1, 0, clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation)
                 db.AddSelectParameter("TransactionID", Value1, ParamTestEnum.Equal, OrderCriteriaEnum.None, False, 1)
                 db.AddSelectParameter("ParentTransactionID", Value1, ParamTestEnum.Equal, OrderCriteriaEnum.None, False, 1)

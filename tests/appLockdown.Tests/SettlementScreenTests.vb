@@ -91,4 +91,89 @@ Public Class SettlementScreenTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Two residents settled on one check to the bank one banks with and the other saves at: $22.00
+    ''' of the first one's balance, $8.40 of the other one's savings. Settlement History's View
+    ''' prints each one's amounts and their totals; the settlement voided there gives both their
+    ''' money back.
+    ''' </summary>
+    <Fact>
+    Public Sub TheSettlementReportPrintsEachResidentsAmountsAndAVoidGivesThemBack()
+        Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 6)
+        Dim Bank As Integer = CInt(Globals.GlobalSettings.CashDrawer.BankAccountID)
+        Dim Target As BankAccount = New BankAccountList().NewBankAccount
+        Target.AccountName = "SETTLED " & Tag
+        Target.DBNew()
+        Globals.GlobalSettings.LoadBankAccounts()
+        Dim Residents As FinancialEntity() = {OpenSite.OpenEntity("STA" & Tag, FinancialEntity.EntityGroupEnum.Resident, 2200), OpenSite.OpenEntity("STB" & Tag, FinancialEntity.EntityGroupEnum.Resident, 1840)}
+        Residents(1).TransferToSavings(Globals.GlobalSettings.Database, Nothing, 840, "SAVINGS", False, Now, Now, "", 0, 0, Bank, False, ResidentBalanceType.ResidentBalanceTypeEnum.Savings)
+        Residents(0).PrimaryBankAccountID = Target.BankAccountID
+        Residents(1).PrimarySavingsBankAccountID = Target.BankAccountID
+        For Each r As FinancialEntity In Residents
+            r.DBUpdate()
+        Next
+        Dim Options As UserOptions = Globals.GlobalSettings.UserOptions
+        Dim SavedSweep As Long = Options.SweepEntityID
+        Dim SavedSavings As Boolean = Options.SavingsAccountsEnabled
+        Options.SweepEntityID = OpenSite.OpenEntity("STF" & Tag, FinancialEntity.EntityGroupEnum.SiteFund, 0).EntityID
+        Options.SavingsAccountsEnabled = True
+        Dim SavedCulture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Dim Window As New ScreenEntries
+        Try
+            Dim Seen As New List(Of String)
+            Window.OnDialog = Function(f As Form) ResidentBillingScreenTests.AnswerYes(f, Seen)
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Settlement"))
+            Dim Screen As ucSettlementCheck = DirectCast(Window.TopScreen(), ucSettlementCheck)
+            Dim Number As Long
+            Window.Watch(Sub()
+                             For i As Integer = 1 To 10
+                                 Application.DoEvents()
+                                 Threading.Thread.Sleep(20)
+                             Next
+                             Dim ToBank As Infragistics.Win.UltraWinEditors.UltraComboEditor = MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(Screen, "cmbToBankAccount")
+                             ToBank.SelectedIndex = Enumerable.Range(0, ToBank.Items.Count).First(Function(i) CType(ToBank.Items(i).DataValue, BankAccount).BankAccountID = Target.BankAccountID)
+                             Screen.cmbToBankAccount_SelectionChanged(ToBank, EventArgs.Empty)
+                             MainWindowTests.Find(Of CheckBox)(Screen, "chkSelectAll").Checked = True
+                             Dim Check As ucCheck = MainWindowTests.Find(Of ucCheck)(Screen, "UcCheck1")
+                             Check.PayTo = Target.AccountName
+                             Check.Amount = 3040
+                             Number = Check.CheckNumber
+                             MainWindowTests.Find(Of Button)(Screen, "cmdSave").PerformClick()
+                         End Sub)
+            Assert.Empty(Seen)
+            Assert.Equal({0, 1000}, Residents.Select(Function(r) r.GetPrimaryAccountBalance(Bank)))
+            Assert.Equal(0, Residents(1).GetResidentAccountBalance(ResidentBalanceType.ResidentBalanceTypeEnum.Savings, Bank))
+            Window.MainForm.DisplayStack.CloseScreen()
+
+            ' Settlement History › View: each row and the totals.
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Settlement History"))
+            Dim History As Control = Window.TopScreen()
+            Dim Row As UltraGridRow = MainWindowTests.Find(Of UltraGrid)(History, "gridTransactions").Rows.Cast(Of UltraGridRow).Single(Function(r) CLng(r.Cells("CheckNumber").Value) = Number)
+            Row.Selected = True
+            Window.Watch(Sub() MainWindowTests.Find(Of Button)(History, "cmdView").PerformClick())
+            Dim Lines As String() = String.Join(vbLf, MainWindowTests.Find(Of GrapeCity.ActiveReports.Viewer.Win.Viewer)(Window.TopScreen(), "Viewer1").Document.Pages.Select(Function(Page) Page.GetText())).Split(CChar(vbLf))
+            Dim Amounts = Function(Name As String) System.Text.RegularExpressions.Regex.Matches(Lines.Single(Function(l) l.Contains(Name)), "\$[\d.,]+").Cast(Of System.Text.RegularExpressions.Match).Select(Function(m) m.Value)
+            Assert.Equal({"$22.00", "$0.00", "$0.00"}, Amounts(Residents(0).Name))
+            Assert.Equal({"$0.00", "$8.40", "$0.00"}, Amounts(Residents(1).Name))
+            Assert.Equal({"$22.00", "$8.40", "$0.00"}, Amounts(Lines.Last(Function(l) l.Contains("$")).Trim))
+            Window.MainForm.DisplayStack.CloseScreen()
+
+            ' Void, answered Yes: the residents have their balances again.
+            Row.Selected = True
+            Window.Watch(Sub() MainWindowTests.Find(Of Button)(History, "cmdVoid").PerformClick())
+            For Each Popup As frmMsgPopup In Application.OpenForms.OfType(Of frmMsgPopup).ToArray
+                Popup.Close()
+            Next
+            Assert.Contains("The settlement has been voided.", Seen)
+            Assert.Equal({2200, 1000}, Residents.Select(Function(r) r.GetPrimaryAccountBalance(Bank)))
+            Assert.Equal(840, Residents(1).GetResidentAccountBalance(ResidentBalanceType.ResidentBalanceTypeEnum.Savings, Bank))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = SavedCulture
+            Options.SweepEntityID = SavedSweep
+            Options.SavingsAccountsEnabled = SavedSavings
+            Window.Close()
+        End Try
+    End Sub
+
 End Class
