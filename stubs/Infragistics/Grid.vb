@@ -692,10 +692,8 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             Me.New(key)
             GroupID = id
         End Sub
-        ''' <summary>The designer's unbound column (key and unbound index): no data property binds to it.</summary>
         Public Sub New(key As String, index As Integer)
             Me.New(key)
-            IsUnbound = True
         End Sub
         Public Sub New(key As String, index As Integer, valueList As Object, id As Integer, sortIndex As Integer, a As Integer, b As Integer, sortIndicator As SortIndicator, flag As Boolean)
             Me.New(key)
@@ -710,7 +708,6 @@ Namespace Global.Infragistics.Win.UltraWinGrid
         Public ReadOnly Property Header As HeaderBase
         Friend Property View As DataGridViewColumn
         Friend Property IsBound As Boolean
-        Friend Property IsUnbound As Boolean
         ''' <summary>Added for a field of the data source, not by the designer or the code.</summary>
         Friend Property FromData As Boolean
 
@@ -1421,7 +1418,6 @@ Namespace Global.Infragistics.Win.UltraWinGrid
                 For Each p As PropertyDescriptor In props
                     If GetType(IList).IsAssignableFrom(p.PropertyType) AndAlso p.PropertyType IsNot GetType(Byte()) Then Continue For
                     Dim col As UltraGridColumn = band.Columns.Find(p.Name)
-                    If col IsNot Nothing AndAlso col.IsUnbound Then Continue For
                     If col Is Nothing Then
                         col = New UltraGridColumn(p.Name) With {.FromData = True}
                         col.Band = band
@@ -1738,18 +1734,20 @@ Namespace Global.Infragistics.Win.UltraWinGrid
                 cell.OriginalValueStore = value
                 Return
             End If
-            ' A value of another type (a number given as text) is converted to the column's type, as the grid's editors do.
+            ' A value of another type (a number given as text, an enum member's name) is converted to the column's type, as the grid's editors do.
             Dim bound As PropertyDescriptor = If(v.OwningRow.DataBoundItem Is Nothing OrElse v.OwningColumn Is Nothing OrElse v.OwningColumn.DataPropertyName = "", Nothing, TypeDescriptor.GetProperties(v.OwningRow.DataBoundItem).Find(v.OwningColumn.DataPropertyName, True))
             Dim t As Type = If(bound IsNot Nothing, bound.PropertyType, v.ValueType)
             If t IsNot Nothing Then t = If(System.Nullable.GetUnderlyingType(t), t)
             If t IsNot Nothing AndAlso Not t.IsEnum AndAlso GetType(IConvertible).IsAssignableFrom(t) AndAlso TypeOf value Is IConvertible AndAlso Not TypeOf value Is DBNull AndAlso Not t.IsInstanceOfType(value) Then value = Convert.ChangeType(value, t)
+            If t IsNot Nothing AndAlso t.IsEnum AndAlso TypeOf value Is String Then value = [Enum].Parse(t, CStr(value))
             Dim e As New BeforeCellUpdateEventArgs(cell, value)
             RaiseEvent BeforeCellUpdate(Me, e)
             If e.Cancel Then Return
             _settingValue = True
             Try
                 If v.IsInEditMode Then CancelEdit() : EndEdit()
-                v.Value = If(value Is Nothing, DBNull.Value, value)
+                ' Nothing given to a list object's property is passed as Nothing (a value type's default), to a table's field as DBNull.
+                v.Value = If(value Is Nothing AndAlso (bound Is Nothing OrElse TypeOf v.OwningRow.DataBoundItem Is System.Data.DataRowView), DBNull.Value, value)
             Finally
                 _settingValue = False
             End Try

@@ -128,10 +128,11 @@ Public Class CommissaryCycleTests
     ''' On a site selling onsite stock: a purchase order written and received raises the stock on
     ''' hand; two residents' orders entered on Edit Orders, the first posted as it is saved, the
     ''' second by Post, each become an invoice that bills the resident the total with tax, marks
-    ''' the order's lines posted and takes the units out of stock; a credited line pays the
-    ''' resident back and puts its units back in stock; Orders › Reports shows each invoice's
-    ''' lines; Mass Credit credits the other invoice's line for a reason that does not credit
-    ''' inventory: the resident is paid back, the stock stays.
+    ''' the order's lines posted and takes the units out of stock; a line credited for a reason
+    ''' picked in the grid that credits inventory pays the resident back and puts its units back
+    ''' in stock; Orders › Reports shows each invoice's lines; Mass Credit credits the other
+    ''' invoice's line for a reason that does not credit inventory: the resident is paid back, the
+    ''' stock stays.
     ''' </summary>
     <Fact>
     Public Sub StockIsBoughtReceivedAndSoldToResidentsWhoseOrdersArePostedAndCredited()
@@ -145,6 +146,7 @@ Public Class CommissaryCycleTests
         Dim Shown As New List(Of String)
         Dim PostNow As Boolean
         Dim Missing As CreditReason = Nothing
+        Dim Damaged As CreditReason = Nothing
         Try
             Window.OnDialog = Function(f As Form)
                                   Shown.Add(MessageOf(f))
@@ -221,14 +223,23 @@ Public Class CommissaryCycleTests
             Assert.Equal({Stocked(0) - 3, Stocked(1) - 1}, Goods.Products.Select(Function(p) Goods.OnHand(p)))
             CloseScreens(Window)
 
-            ' Orders › Credit Orders: one soap of the first resident's order credited (no reason:
-            ' the units go back, as a new reason's Credit Inventory), and posted.
+            ' Orders › Credit Orders: one soap of the first resident's order credited for a
+            ' reason that credits inventory, picked in its row (the site has reasons, so one is
+            ' required), and posted.
+            Damaged = New CreditReasonList().NewCreditReason
+            Damaged.CodeDescription = "DAMAGED " & Goods.Vendor.Name
+            Damaged.CreditReasonType = CreditReason.CreditReasonTypes.Local
+            Damaged.CreditType = CreditReason.CreditTypes.NormalCredit
+            Damaged.IsCreditInventory = True
+            Damaged.DBNew()
             Window.Watch(Sub()
                              ClickItem(Window, "Credit Orders")
                              Dim Screen As ucResidentOrders = DirectCast(Window.TopScreen(), ucResidentOrders)
                              Screen.GetType.GetMethod("UcAccountFind1_ResidentSelected", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Screen, {Buyers(0), True})
                              Dim Credit As Control = Window.TopScreen()
-                             Rows(Credit, "gridTransactions").Single(Function(r) CInt(r.Cells("ProductID").Value) = Goods.Products(0).ProductID).Cells("QtyPendingCredit").Value = 1
+                             Dim Soap As UltraGridRow = Rows(Credit, "gridTransactions").Single(Function(r) CInt(r.Cells("ProductID").Value) = Goods.Products(0).ProductID)
+                             Soap.Cells("QtyPendingCredit").Value = 1
+                             Soap.Cells("CreditReasonDisplay").Value = Damaged.CreditReasonID
                              Handle(Credit, "cmdSave_Click")
                              Handle(Screen, "cmdSend_Click")
                          End Sub)
@@ -306,11 +317,12 @@ Public Class CommissaryCycleTests
             CloseScreens(Window)
             Window.Close()
             Goods.Dispose()
-            ' The reason put away, so other credits need none.
-            If Missing IsNot Nothing Then
-                Missing.IsActive = False
-                Missing.DBUpdate()
-            End If
+            ' The reasons put away, so other credits need none.
+            For Each Reason As CreditReason In {Damaged, Missing}
+                If Reason Is Nothing Then Continue For
+                Reason.IsActive = False
+                Reason.DBUpdate()
+            Next
             Options.EnableOnsiteInventory = False
             Options.CommissaryPostingPrompt = False
         End Try
