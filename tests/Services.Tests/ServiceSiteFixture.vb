@@ -78,6 +78,19 @@ Public Class LockdownServiceFixture
         GetType(LockdownService.LockdownService).GetMethod(Name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Service, Args)
     End Sub
 
+    ''' <summary>
+    ''' Waits until the service's ten-second work starts a tick after this call. A tick logs in and
+    ''' reads the site's options when it starts, so one that started before a test set its options
+    ''' works with the earlier ones until it ends.
+    ''' </summary>
+    Public Sub AwaitNextTick()
+        Dim Since As Date = Date.Now
+        Dim Started As FieldInfo = GetType(LockdownService.LockdownService).GetField("_StartTenSecProcessing", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Do While CDate(Started.GetValue(Service)) <= Since AndAlso Date.Now < Since.AddSeconds(150)
+            Threading.Thread.Sleep(500)
+        Loop
+    End Sub
+
     Public Overrides Sub Dispose()
         Try
             Run("OnStop", New Object() {})

@@ -82,6 +82,7 @@ Partial Public Class LockdownServiceTests
                 .WarehouseCode = "WH49"
                 .FileTransferEnabled = True
             End With
+            _Fixture.AwaitNextTick()
             Try
                 File.WriteAllText(Path.Combine(_Fixture.SharedFolder, "POrder51.txt"), "1001,12,2.50")
                 ' The program's exports name their files in the shared folder with a backslash.
@@ -114,6 +115,7 @@ Partial Public Class LockdownServiceTests
                 .WarehouseCode = "WH52"
                 .FileTransferEnabled = True
             End With
+            _Fixture.AwaitNextTick()
             Dim Transfers As New FileTransferList
             Dim Mine = Function() As List(Of FileTransfer)
                            Transfers.DBFind(True, FileTransferList.DBFindEnum.All, 0)
