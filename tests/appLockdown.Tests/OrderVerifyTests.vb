@@ -185,6 +185,8 @@ Public Class OrderVerifyTests
         Dim Seen As New List(Of String)
         Dim Failed As New List(Of String)
         Window.OnDialog = ReportScreenTests.Record(Seen)
+        Dim SavedCulture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
         Try
             Dim Code As Integer
             Dim Customer As FinancialEntity = NewImportingCustomer(Tag, Folder, Code)
@@ -218,6 +220,7 @@ Public Class OrderVerifyTests
             Next
             Assert.True(Failed.Count = 0, String.Join(vbLf, Failed))
         Finally
+            Threading.Thread.CurrentThread.CurrentCulture = SavedCulture
             CommissaryCycleTests.CloseScreens(Window)
             Window.Close()
             Globals.GlobalSettings.UserOptions.IsWarehouse = False

@@ -103,6 +103,8 @@ Public Class ReportScreenViewTests
         Dim Window As New ScreenEntries
         Dim Seen As New List(Of String)
         Window.OnDialog = ReportScreenTests.Record(Seen)
+        Dim SavedCulture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
         Try
             Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "ISBA Reporting"))
             Dim Screen As Control = Window.TopScreen()
@@ -115,6 +117,7 @@ Public Class ReportScreenViewTests
             Assert.Contains(Fund.DisplayName, Text)
             Assert.Contains("$4.37", Text)
         Finally
+            Threading.Thread.CurrentThread.CurrentCulture = SavedCulture
             While Window.MainForm.DisplayStack.IsDisplayActive
                 Window.MainForm.DisplayStack.CloseScreen()
             End While
