@@ -4,7 +4,7 @@
 ''' </summary>
 Partial Public Class LockdownServiceTests
 
-    Private Shared Function NewEntity(ByVal Name As String, ByVal Group As FinancialEntity.EntityGroupEnum) As FinancialEntity
+    Friend Shared Function NewEntity(ByVal Name As String, ByVal Group As FinancialEntity.EntityGroupEnum) As FinancialEntity
         Dim e As FinancialEntity = New FinancialEntityList().NewEntity
         e.Name = Name
         e.EntityGroup = Group

@@ -16,14 +16,6 @@ Public Class CollectCommissaryPostingTests
         _Fixture = Fixture
     End Sub
 
-    Private Shared Function NewEntity(ByVal Name As String, ByVal Group As FinancialEntity.EntityGroupEnum) As FinancialEntity
-        Dim e As FinancialEntity = New FinancialEntityList().NewEntity
-        e.Name = Name
-        e.EntityGroup = Group
-        e.IsActive = True
-        Return e
-    End Function
-
     ''' <summary>
     ''' Two residents' families order for them on the web; only the first family has funds on hold
     ''' (the test's own call on the stand-in); the second resident has an order of his own (a posting
@@ -41,11 +33,11 @@ Public Class CollectCommissaryPostingTests
         Dim Location As FinancialEntity = Globals.GlobalSettings.InventoryLocations(0)
         Dim Prices As New PriceList With {.Name = "Collect Store", .MarkupMethod = PriceList.MarkupMethodEnum.CopySitePriceToResidentAndWebAndTax, .IsActive = True}
         Prices.DBNew()
-        Dim Site As FinancialEntity = NewEntity("Collect Store", FinancialEntity.EntityGroupEnum.CustomerSite)
+        Dim Site As FinancialEntity = LockdownServiceTests.NewEntity("Collect Store", FinancialEntity.EntityGroupEnum.CustomerSite)
         Site.OpenEntity(Globals.GlobalSettings.Database, 0L, Transaction.AddTypeEnum.Normal, "", False, Now, Now, "", 0L, 0L, False)
         Dim Detail As New CustomerDetail With {.EntityID = Site.EntityID, .PriceListID = Prices.PriceListID}
         Detail.DBNew()
-        Dim Fund As FinancialEntity = NewEntity("Collect Fund", FinancialEntity.EntityGroupEnum.SiteFund)
+        Dim Fund As FinancialEntity = LockdownServiceTests.NewEntity("Collect Fund", FinancialEntity.EntityGroupEnum.SiteFund)
         Fund.CustomerID = Site.EntityID
         Fund.InventoryID = Location.EntityID
         Fund.OpenEntity(Globals.GlobalSettings.Database, 0L, Transaction.AddTypeEnum.Normal, "", False, Now, Now, "", 0L, 0L, False)
