@@ -26,6 +26,7 @@ Partial Public Class FinancialEntity
                 .DateWritten = CreationDate
                 .DatePosted = CreationDate
                 .IsPosted = True
+                .SettlementType = SettlementType
                 If SettlementType = Transaction.SettlementTypeEnum.Check Then .CheckNumber = SettlementNumber
                 .PayableTo = PayTo
                 .DBNew(Nothing)

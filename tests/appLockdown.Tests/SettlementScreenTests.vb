@@ -95,10 +95,12 @@ Public Class SettlementScreenTests
     ''' Two residents settled on one check to the bank one banks with and the other saves at: $22.00
     ''' of the first one's balance, $8.40 of the other one's savings. Settlement History's View
     ''' prints each one's amounts and their totals; the settlement voided there gives both their
-    ''' money back.
+    ''' money back. Settled by ACH instead, its void is refused and they stay settled.
     ''' </summary>
-    <Fact>
-    Public Sub TheSettlementReportPrintsEachResidentsAmountsAndAVoidGivesThemBack()
+    <Theory>
+    <InlineData(False)>
+    <InlineData(True)>
+    Public Sub TheSettlementReportPrintsEachResidentsAmountsAndAVoidGivesThemBack(ByVal Ach As Boolean)
         Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 6)
         Dim Bank As Integer = CInt(Globals.GlobalSettings.CashDrawer.BankAccountID)
         Dim Target As BankAccount = New BankAccountList().NewBankAccount
@@ -115,8 +117,12 @@ Public Class SettlementScreenTests
         Dim Options As UserOptions = Globals.GlobalSettings.UserOptions
         Dim SavedSweep As Long = Options.SweepEntityID
         Dim SavedSavings As Boolean = Options.SavingsAccountsEnabled
+        Dim SavedAch As Boolean = Options.SettlementUseAchSettlements
+        Dim SavedAchFund As Long = Options.SettlementAchFundIdDefault
         Options.SweepEntityID = OpenSite.OpenEntity("STF" & Tag, FinancialEntity.EntityGroupEnum.SiteFund, 0).EntityID
         Options.SavingsAccountsEnabled = True
+        Options.SettlementAchFundIdDefault = Options.SweepEntityID
+        Options.SettlementUseAchSettlements = Ach
         Dim SavedCulture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
         Dim Window As New ScreenEntries
@@ -125,7 +131,6 @@ Public Class SettlementScreenTests
             Window.OnDialog = Function(f As Form) ResidentBillingScreenTests.AnswerYes(f, Seen)
             Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Settlement"))
             Dim Screen As ucSettlementCheck = DirectCast(Window.TopScreen(), ucSettlementCheck)
-            Dim Number As Long
             Window.Watch(Sub()
                              For i As Integer = 1 To 10
                                  Application.DoEvents()
@@ -138,7 +143,6 @@ Public Class SettlementScreenTests
                              Dim Check As ucCheck = MainWindowTests.Find(Of ucCheck)(Screen, "UcCheck1")
                              Check.PayTo = Target.AccountName
                              Check.Amount = 3040
-                             Number = Check.CheckNumber
                              MainWindowTests.Find(Of Button)(Screen, "cmdSave").PerformClick()
                          End Sub)
             Assert.Empty(Seen)
@@ -149,7 +153,7 @@ Public Class SettlementScreenTests
             ' Settlement History › View: each row and the totals.
             Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Settlement History"))
             Dim History As Control = Window.TopScreen()
-            Dim Row As UltraGridRow = MainWindowTests.Find(Of UltraGrid)(History, "gridTransactions").Rows.Cast(Of UltraGridRow).Single(Function(r) CLng(r.Cells("CheckNumber").Value) = Number)
+            Dim Row As UltraGridRow = MainWindowTests.Find(Of UltraGrid)(History, "gridTransactions").Rows.Cast(Of UltraGridRow).Single(Function(r) r.Cells("SourceDestination").Text = "To: " & Target.AccountName)
             Row.Selected = True
             Window.Watch(Sub() MainWindowTests.Find(Of Button)(History, "cmdView").PerformClick())
             Dim Lines As String() = String.Join(vbLf, MainWindowTests.Find(Of GrapeCity.ActiveReports.Viewer.Win.Viewer)(Window.TopScreen(), "Viewer1").Document.Pages.Select(Function(Page) Page.GetText())).Split(CChar(vbLf))
@@ -165,13 +169,15 @@ Public Class SettlementScreenTests
             For Each Popup As frmMsgPopup In Application.OpenForms.OfType(Of frmMsgPopup).ToArray
                 Popup.Close()
             Next
-            Assert.Contains("The settlement has been voided.", Seen)
-            Assert.Equal({2200, 1000}, Residents.Select(Function(r) r.GetPrimaryAccountBalance(Bank)))
-            Assert.Equal(840, Residents(1).GetResidentAccountBalance(ResidentBalanceType.ResidentBalanceTypeEnum.Savings, Bank))
+            Assert.Contains(If(Ach, "ACH Settlements cannot be voided.", "The settlement has been voided."), Seen)
+            Assert.Equal({If(Ach, 0, 2200), 1000}, Residents.Select(Function(r) r.GetPrimaryAccountBalance(Bank)))
+            Assert.Equal(If(Ach, 0, 840), Residents(1).GetResidentAccountBalance(ResidentBalanceType.ResidentBalanceTypeEnum.Savings, Bank))
         Finally
             Threading.Thread.CurrentThread.CurrentCulture = SavedCulture
             Options.SweepEntityID = SavedSweep
             Options.SavingsAccountsEnabled = SavedSavings
+            Options.SettlementUseAchSettlements = SavedAch
+            Options.SettlementAchFundIdDefault = SavedAchFund
             Window.Close()
         End Try
     End Sub
