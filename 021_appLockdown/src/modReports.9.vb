@@ -228,7 +228,7 @@ Partial Module modReports
     Public Sub RunINVPeriodInvoiceList(ByVal Destination As ViewPrintEnum, ByVal Customers As FinancialEntityList, ByVal dtStart As Date, ByVal dtEnd As Date, ByVal ViewCredits As CreditView, ByVal CollectView As CollectView, ByVal IndigentView As IndigentView, ByVal VendingView As VendingView, ByVal AllCustomers As Boolean)
         Dim CustomerName As String = ""
         Dim Report As New rptINVPeriodInvoiceList
-        Report.Invoices = GetInvoicesForPeriodReports(Nothing, If(AllCustomers, New FinancialEntityList, Customers), dtStart, dtEnd, ViewCredits, CollectView, IndigentView, CustomerName, VendingView)
+        Report.Invoices = GetInvoicesForPeriodReports(If(Customers.Count = 1, Customers(0), Nothing), Customers, dtStart, dtEnd, ViewCredits, CollectView, IndigentView, CustomerName, VendingView)
         ShowTitled(Destination, Report, "Period Invoice List", If(AllCustomers, "All Customers", CustomersTitle(Customers)) & " " & dtStart.ToShortDateString & " to " & dtEnd.ToShortDateString)
     End Sub
 

@@ -228,4 +228,56 @@ Public Class OrderVerifyTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Period Invoices' Period Invoice List for All Customers lists the orders of every customer (two
+    ''' customers' imported orders), and for one customer its own only.
+    ''' </summary>
+    <Fact>
+    Public Sub ThePeriodInvoiceListOfAllCustomersListsEveryCustomersOrders()
+        Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 5).ToUpper
+        Dim Folders As String() = {Path.Combine(Path.GetTempPath(), "orders" & Tag & "0"), Path.Combine(Path.GetTempPath(), "orders" & Tag & "1")}
+        Globals.GlobalSettings.UserOptions.IsWarehouse = True
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Window.OnDialog = ReportScreenTests.Record(Seen)
+        Try
+            ' Each customer's order of one soap, its number the invoice's reference on the list.
+            Dim Customers As New List(Of FinancialEntity)
+            Dim Number As Integer = New Random().Next(10000, 99998)
+            Dim References As String() = {CStr(Number), CStr(Number + 1)}
+            For i As Integer = 0 To 1
+                Directory.CreateDirectory(Folders(i))
+                Dim Code As Integer
+                Customers.Add(NewImportingCustomer(Tag & i, Folders(i), Code))
+                File.WriteAllLines(Path.Combine(Folders(i), "Order" & References(i) & ".txt"), {"1;77;" & References(i) & ";31;" & Now.ToString("MM/dd/yyyy HH:mm:ss"), "40117;" & Code & ";1;240;SMITH;JOHN;;;A;12;;"})
+            Next
+            Assert.Equal("", New AutomaticOrderImporter().ImportOrders())
+            ' The customer combo's All Customers (index 0), then the first customer.
+            Dim Listed As New List(Of Boolean())
+            For Each Pick As FinancialEntity In {Nothing, Customers(0)}
+                Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Period Invoices"))
+                Dim Screen As Control = Window.TopScreen()
+                Dim Combo As Infragistics.Win.UltraWinEditors.UltraComboEditor = MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(Screen, "cmbCustomers")
+                Combo.SelectedIndex = Enumerable.Range(0, Combo.Items.Count).First(Function(i) If(Pick Is Nothing, i = 0, TypeOf Combo.Items(i).DataValue Is FinancialEntity AndAlso DirectCast(Combo.Items(i).DataValue, FinancialEntity).EntityID = Pick.EntityID))
+                For Each Box As CheckBox In ReportScreenViewTests.Boxes(Screen)
+                    Box.Checked = Box.Name = "chkPeriodInvoiceList"
+                Next
+                Window.Watch(Sub() MainWindowTests.Find(Of Button)(Screen, "cmdView").PerformClick())
+                Dim Lines As String() = String.Join(vbLf, MainWindowTests.Find(Of GrapeCity.ActiveReports.Viewer.Win.Viewer)(Window.TopScreen(), "Viewer1").Document.Pages.Select(Function(Page) Page.GetText())).Split(CChar(vbLf))
+                Listed.Add(References.Select(Function(r) Lines.Any(Function(l) l.Trim.StartsWith(r & " "))).ToArray)
+                CommissaryCycleTests.CloseScreens(Window)
+            Next
+            Assert.Empty(Seen)
+            Assert.Equal({True, True}, Listed(0))
+            Assert.Equal({True, False}, Listed(1))
+        Finally
+            CommissaryCycleTests.CloseScreens(Window)
+            Window.Close()
+            Globals.GlobalSettings.UserOptions.IsWarehouse = False
+            For Each Folder As String In Folders
+                If Directory.Exists(Folder) Then Directory.Delete(Folder, True)
+            Next
+        End Try
+    End Sub
+
 End Class
