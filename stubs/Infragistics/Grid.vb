@@ -1422,6 +1422,10 @@ Namespace Global.Infragistics.Win.UltraWinGrid
                         col = New UltraGridColumn(p.Name) With {.FromData = True}
                         col.Band = band
                         band.Columns.AddWithoutView(col)
+                    ElseIf col.FromData Then
+                        ' A column an earlier source added stands in this source's fields' order.
+                        band.Columns.RemoveAll(Function(c) c Is col)
+                        band.Columns.AddWithoutView(col)
                     End If
                     col.DataType = If(System.Nullable.GetUnderlyingType(p.PropertyType), p.PropertyType)
                     col.IsBound = True
@@ -1481,7 +1485,7 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             ElseIf col.Style = ColumnStyle.CheckBox OrElse col.DataType Is GetType(Boolean) Then
                 v = New DataGridViewCheckBoxColumn()
             ElseIf vl IsNot Nothing Then
-                Dim cb As New DataGridViewComboBoxColumn() With {.DisplayMember = "DisplayText", .ValueMember = "DataValue", .DisplayStyle = DataGridViewComboBoxDisplayStyle.Nothing}
+                Dim cb As New DataGridViewComboBoxColumn() With {.CellTemplate = New ValueListCell(), .DisplayMember = "DisplayText", .ValueMember = "DataValue", .DisplayStyle = DataGridViewComboBoxDisplayStyle.Nothing}
                 For Each it As ValueListItem In vl.ValueListItems
                     cb.Items.Add(it)
                 Next
@@ -1497,6 +1501,24 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             col.View = v
             Return v
         End Function
+
+        ''' <summary>A value-list cell holds the DataValue of the item picked in its drop-down and shows the item's text (Mono's combo cell shows, selects and parses the text alone).</summary>
+        Private Class ValueListCell
+            Inherits DataGridViewComboBoxCell
+            Public Overrides Function ParseFormattedValue(formattedValue As Object, cellStyle As DataGridViewCellStyle, formattedValueTypeConverter As TypeConverter, valueTypeConverter As TypeConverter) As Object
+                Dim it As ValueListItem = Items.OfType(Of ValueListItem).FirstOrDefault(Function(i) Equals(i.DisplayText, formattedValue))
+                Return If(it Is Nothing, MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter), it.DataValue)
+            End Function
+            Protected Overrides Function GetFormattedValue(value As Object, rowIndex As Integer, ByRef cellStyle As DataGridViewCellStyle, valueTypeConverter As TypeConverter, formattedValueTypeConverter As TypeConverter, context As DataGridViewDataErrorContexts) As Object
+                Dim it As ValueListItem = Items.OfType(Of ValueListItem).FirstOrDefault(Function(i) ValueListItemsCollection.SameValue(i.DataValue, value))
+                Return If(it Is Nothing, MyBase.GetFormattedValue(value, rowIndex, cellStyle, valueTypeConverter, formattedValueTypeConverter, context), it.DisplayText)
+            End Function
+            Public Overrides Sub InitializeEditingControl(rowIndex As Integer, initialFormattedValue As Object, dataGridViewCellStyle As DataGridViewCellStyle)
+                MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle)
+                Dim cb As ComboBox = DirectCast(DataGridView.EditingControl, ComboBox)
+                cb.SelectedIndex = cb.FindStringExact(CStr(initialFormattedValue))
+            End Sub
+        End Class
 
         Friend Sub AddUnboundColumn(col As UltraGridColumn)
             If _binding OrElse MyBase.DataSource Is Nothing AndAlso MyBase.Columns.Count = 0 Then Return
@@ -2065,6 +2087,23 @@ Namespace Global.Infragistics.Win.UltraWinGrid
         Protected Overrides Sub OnColumnDisplayIndexChanged(e As DataGridViewColumnEventArgs)
             MyBase.OnColumnDisplayIndexChanged(e)
             If Not _binding Then RaiseEvent AfterColPosChanged(Me, New AfterColPosChangedEventArgs())
+        End Sub
+        ''' <summary>The grid's KeyPress comes before the cell's editor takes the character, as Infragistics raises it (Mono's view hands it to the editor first).</summary>
+        Protected Overrides Function ProcessKeyEventArgs(ByRef m As Message) As Boolean
+            If m.Msg <> &H102 OrElse EditingControl Is Nothing Then Return MyBase.ProcessKeyEventArgs(m)
+            Dim e As New KeyPressEventArgs(ChrW(m.WParam.ToInt32()))
+            OnKeyPress(e)
+            If e.Handled Then Return True
+            _keyPressRaised = True
+            Try
+                Return MyBase.ProcessKeyEventArgs(m)
+            Finally
+                _keyPressRaised = False
+            End Try
+        End Function
+        Private _keyPressRaised As Boolean
+        Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
+            If Not _keyPressRaised Then MyBase.OnKeyPress(e)
         End Sub
         Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
             ' Let the form see the keys first, as the program's KeyDown handlers drive the navigation.

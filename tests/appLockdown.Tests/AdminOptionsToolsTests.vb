@@ -166,8 +166,9 @@ Public Class AdminOptionsToolsTests
     ''' <summary>
     ''' SQL Browser, behind its warning and access code, runs each query typed and shows its rows
     ''' in its own columns: a query with no rows shows an empty table, and the next query only its
-    ''' own columns (the grid stand-in showed a data set's tables, not the rows of its table; then
-    ''' it kept an earlier query's columns, whose empty cells failed the browser's row handler).
+    ''' own columns, in its SELECT order (the grid stand-in showed a data set's tables, not the rows
+    ''' of its table; then it kept an earlier query's columns, whose empty cells failed the
+    ''' browser's row handler; then a column of the earlier query kept its earlier place).
     ''' </summary>
     <Fact>
     Public Sub SqlBrowserShowsTheRowsOfTheQuery()
@@ -176,7 +177,7 @@ Public Class AdminOptionsToolsTests
                                                          ClickOnItsTab(d, "lblSQLBrowser")
                                                          Dim Browser As Control = TFGlobals.MainForm.Controls.Find("MainPanel", True).Single().Controls.OfType(Of ucSQLBrowser).Single()
                                                          Dim Grid As Infragistics.Win.UltraWinGrid.UltraGrid = MainWindowTests.Find(Of Infragistics.Win.UltraWinGrid.UltraGrid)(Browser, "gridSQL")
-                                                         For Each Query As String In {"SELECT Name FROM Entities WHERE EntityID <= 3 ORDER BY EntityID", "SELECT Name FROM Entities WHERE EntityID < 0", "SELECT EntityID FROM Entities WHERE EntityID = 2"}
+                                                         For Each Query As String In {"SELECT Name FROM Entities WHERE EntityID <= 3 ORDER BY EntityID", "SELECT Name FROM Entities WHERE EntityID < 0", "SELECT EntityID FROM Entities WHERE EntityID = 2", "SELECT Name, EntityID FROM Entities WHERE EntityID = 2"}
                                                              Browser.Controls.Find("txtQuery", True).Single().Text = Query
                                                              DirectCast(Browser.Controls.Find("cmdQuery", True).Single(), Button).PerformClick()
                                                              Shown.Add(String.Join(",", Grid.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).Select(Function(c) c.HeaderText)) & ":" &
@@ -184,7 +185,7 @@ Public Class AdminOptionsToolsTests
                                                          Next
                                                      End Sub, Answers("Yes", "TURTLE"))
         Assert.Equal(2, Seen.Count)
-        Assert.Equal({"Name:Commissary,General Fund,Over / Short", "Name:", "EntityID:2"}, Shown)
+        Assert.Equal({"Name:Commissary,General Fund,Over / Short", "Name:", "EntityID:2", "Name,EntityID:General Fund"}, Shown)
     End Sub
 
     ''' <summary>

@@ -239,7 +239,10 @@ Public Class CommissaryCycleTests
                              Dim Credit As Control = Window.TopScreen()
                              Dim Soap As UltraGridRow = Rows(Credit, "gridTransactions").Single(Function(r) CInt(r.Cells("ProductID").Value) = Goods.Products(0).ProductID)
                              Soap.Cells("QtyPendingCredit").Value = 1
-                             Soap.Cells("CreditReasonDisplay").Value = Damaged.CreditReasonID
+                             ' The reasons shown, and the row's reason picked in its drop-down by its first letter.
+                             Handle(Credit, "lblShowCreditReasons_Click")
+                             Soap.Cells("CreditReasonDisplay").Activate()
+                             Press(MainWindowTests.Find(Of UltraGrid)(Credit, "gridTransactions"), "D" & vbTab)
                              Handle(Credit, "cmdSave_Click")
                              Handle(Screen, "cmdSend_Click")
                          End Sub)
@@ -385,7 +388,7 @@ Public Class CommissaryCycleTests
     ''' </summary>
     Private Shared Sub Press(ByVal Grid As UltraGrid, ByVal Typed As String)
         For Each k As Char In Typed
-            Dim Target As Control = If(Grid.IsCurrentCellInEditMode, Grid.EditingControl, Grid)
+            Dim Target As Control = If(Grid.IsCurrentCellInEditMode AndAlso Grid.EditingControl.Focused, Grid.EditingControl, Grid)
             Dim Down As Message = Message.Create(Target.Handle, &H100, New IntPtr(AscW(k)), IntPtr.Zero)
             If Target.PreProcessControlMessage(Down) = PreProcessControlState.MessageProcessed Then Continue For
             For Each m As Message In {Down, Message.Create(Target.Handle, &H102, New IntPtr(AscW(k)), IntPtr.Zero)}
