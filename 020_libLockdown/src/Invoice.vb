@@ -325,21 +325,30 @@ Public Class Invoice
 
     ''' <summary>
     ''' Closes the invoice against its transaction: totals it from its lines, dates it and saves it.
+    ''' A collect invoice's onsite units leave stock now, once its holds are settled: a line reset
+    ''' because its hold could not cover it ships none.
     ''' </summary>
     Public Sub FinalizeInvoice(ByVal InvoiceTransaction As Transaction)
         LoadOrders()
         CalculateTotals()
         IsFinalized = True
         DateFinalized = InvoiceTransaction.DatePosted
+        Dim saleEntity As FinancialEntity = GlobalSettings.SiteFunds.Find(SaleEntityID)
+        If IsCollect AndAlso IsOnsite AndAlso saleEntity IsNot Nothing AndAlso saleEntity.InventoryID > 0 Then
+            For Each d As InvoiceDetail In Orders
+                If d.QtyShipped > 0 Then InvoiceTransaction.InventorySaleItem(InvoiceTransaction, saleEntity.InventoryID, d.ProductID, d.QtyShipped, d.SubTotalAmount, 0, "", DateFinalized, DateFinalized, "")
+            Next
+        End If
         _row("CheckID") = CInt(InvoiceTransaction.TransactionID)
         DBUpdate()
     End Sub
 
     ''' <summary>
     ''' Turns the unposted orders of the invoice's sale entity for the customer site into lines of
-    ''' this invoice, at the site's prices, bills each resident his lines payable to the sale entity,
-    ''' marks the orders posted and totals the invoice. Residents whose accounts are closed are left
-    ''' out (and listed in _NotProcessed) when the options say so. True when anything was posted.
+    ''' this invoice, at the site's prices, bills each resident the lines he funds himself payable
+    ''' to the sale entity (a family's web order is charged to its hold), marks the orders posted
+    ''' and totals the invoice. Residents whose accounts are closed are left out (and listed in
+    ''' _NotProcessed) when the options say so. True when anything was posted.
     ''' Indigent orders (HHIndigentGUID, IndigentEntities) are posted like the others, at once
     ''' (PostImmediately).
     ''' </summary>
@@ -432,6 +441,7 @@ Public Class Invoice
                 Continue For
             End If
             Dim residentTotal As Long = 0
+            Dim allowances As AccountList = If(IsCollect, resident.GetCollectAllowanceAccounts, New AccountList)
             For Each line As Preorder In Preorders
                 If line.IsPosted OrElse line.OrderEntityID <> resident.EntityID OrElse line.Quantity <= 0 Then Continue For
                 Dim price As ProductPrice = GlobalSettings.GetCustomerPrices(line.CustomerSiteID).Find(ProductPriceList.FindEnum.ByProductID, line.ProductID)
@@ -462,9 +472,21 @@ Public Class Invoice
                 d.TaxRate3 = If(price.IsTaxable3, price.TaxRate3, 0)
                 d.TaxRate4 = If(price.IsTaxable4, price.TaxRate4, 0)
                 d.CalculateTotals()
-                ' An onsite sale takes its units out of the sale entity's inventory location.
-                If IsOnsite AndAlso saleEntity IsNot Nothing AndAlso saleEntity.InventoryID > 0 Then InvoiceTransaction.InventorySaleItem(InvoiceTransaction, saleEntity.InventoryID, line.ProductID, line.Quantity, d.SubTotalAmount, 0, "", DateFinalized, DateFinalized, "")
-                residentTotal += d.TotalAmount
+                ' On a collect invoice the resident's own line is bought from a collect allowance
+                ' that covers it, and settled from that family's hold; one none covers is left to
+                ' the posting's local post, paid from his balance.
+                If IsCollect AndAlso line.RemoteEntityID = 0 Then
+                    Dim allowance As Account = allowances.Cast(Of Account).FirstOrDefault(Function(a) a.Balance > 0 AndAlso a.Balance >= d.TotalAmount)
+                    If allowance Is Nothing Then d.Delete() : Continue For
+                    resident.CollectAllowanceDisburse(GlobalSettings.Database, InvoiceTransaction, resident, DateFinalized, DateFinalized, d.TotalAmount, allowance.SubAccountKey, Comment, "")
+                    allowance.Balance -= d.TotalAmount
+                    d.RemoteEntityID = allowance.SubAccountKey
+                End If
+                ' An onsite sale takes its units out of the sale entity's inventory location (a
+                ' collect one when it is finalized).
+                If IsOnsite AndAlso Not IsCollect AndAlso saleEntity IsNot Nothing AndAlso saleEntity.InventoryID > 0 Then InvoiceTransaction.InventorySaleItem(InvoiceTransaction, saleEntity.InventoryID, line.ProductID, line.Quantity, d.SubTotalAmount, 0, "", DateFinalized, DateFinalized, "")
+                ' The resident pays for his own lines; what a family funds is charged to its hold.
+                If d.RemoteEntityID = 0 Then residentTotal += d.TotalAmount
                 line.IsPosted = True
                 line.InvoiceID = InvoiceID
                 posted = True

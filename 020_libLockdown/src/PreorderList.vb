@@ -164,6 +164,8 @@ Public Class PreorderList
         Dim inv As New InventoryProductList, prices As New ProductPriceList
         If _FilterSet AndAlso _FilterInventoryID > 0 Then inv.DBFind(True, InventoryProductList.DBFindEnum.ByInventoryID, _FilterInventoryID)
         If _FilterSet AndAlso _FilterPriceListID > 0 Then prices.DBFind(ProductPriceList.DBFindEnum.ByPriceListID, _FilterPriceListID)
+        Dim allowances As New AccountList
+        If _FilterSet AndAlso _FilterIsCollect Then allowances.DBFind(True, AccountList.DBFindEnum.AllByNumber, AccountList.AccountType.COLLECT_RESIDENT_ALLOWANCE)
         With Globals.GlobalSettings.Database
             .AddSelectParameter("IsPosted", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
             .AddSelectParameter("SaleEntityID", SaleEntityID, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
@@ -172,7 +174,13 @@ Public Class PreorderList
                 If IgnoreVendOrders Then .AddSelectParameter("VendingMachineID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
                 Return
             End If
-            .AddSelectParameter("RemoteEntityID", 0, If(_FilterIsCollect, SearchParameter.ParamTestEnum.GreaterThan, SearchParameter.ParamTestEnum.Equal), SearchParameter.OrderCriteriaEnum.None, False, 0)
+            ' A collect posting takes the orders families fund: their web orders, and the orders of
+            ' the residents a collect allowance is held for.
+            If _FilterIsCollect Then
+                .AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
+                .AddSelectParameter("OrderEntityID", "(-1" & String.Concat(allowances.Cast(Of Account).Where(Function(a) a.Balance > 0).Select(Function(a) "," & a.EntityID)) & ")", SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None, False, 1)
+            End If
+            .AddSelectParameter("RemoteEntityID", 0, If(_FilterIsCollect, SearchParameter.ParamTestEnum.GreaterThan, SearchParameter.ParamTestEnum.Equal), SearchParameter.OrderCriteriaEnum.None, False, If(_FilterIsCollect, 1, 0))
             .AddSelectParameter("VendingMachineID", 0, If(_FilterIsVendPost, SearchParameter.ParamTestEnum.GreaterThan, SearchParameter.ParamTestEnum.Equal), SearchParameter.OrderCriteriaEnum.None, False, 0)
             If _FilterInventoryID > 0 Then
                 Dim sb As New System.Text.StringBuilder("(-1")

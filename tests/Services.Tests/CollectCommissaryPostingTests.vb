@@ -17,16 +17,18 @@ Public Class CollectCommissaryPostingTests
     End Sub
 
     ''' <summary>
-    ''' Two residents' families order for them on the web; only the first family has funds on hold
-    ''' (the test's own call on the stand-in); the second resident has an order of his own (a posting
-    ''' starts only for residents' own orders). The posting goes through each of its states to
-    ''' Complete: the first resident's web order is
-    ''' posted on the posting's collect invoice and charged to his family's hold, and its receipt
-    ''' line reaches the service; the second family's order is not taken, and his own order is
-    ''' posted locally, charged to no hold.
+    ''' On an onsite store taxing its goods at 10 %, the families of two residents hold funds for
+    ''' them (the test's own calls on the stand-in), and each resident has an order of his own. The
+    ''' first resident's families order for him on the web: one's hold covers the order, the
+    ''' other's covers the goods but not the tax. The second resident's family holds funds with no
+    ''' order: a collect allowance. The posting goes through each of its states to Complete: the
+    ''' covered web order is charged to its family's hold and not to the resident; the one its hold
+    ''' can't cover is reset, neither billed nor taken from stock; the first resident's own order
+    ''' is paid from his balance, not settled against a hold; the second's is bought from his
+    ''' allowance, charged to that family's hold.
     ''' </summary>
     <Fact>
-    Public Sub ThePostingRunsToItsEndAndPostsTheOrderTheFamilysHeldFundsPayFor()
+    Public Sub ThePostingRunsToItsEndAndChargesTheFamiliesHoldsForWhatTheyFund()
         _Fixture.LogIn()
         ' The commissary: a price list that prices the web, its customer site, the fund selling
         ' from the inventory location, and a product stocked there and sold on the web.
@@ -35,7 +37,7 @@ Public Class CollectCommissaryPostingTests
         Prices.DBNew()
         Dim Site As FinancialEntity = LockdownServiceTests.NewEntity("Collect Store", FinancialEntity.EntityGroupEnum.CustomerSite)
         Site.OpenEntity(Globals.GlobalSettings.Database, 0L, Transaction.AddTypeEnum.Normal, "", False, Now, Now, "", 0L, 0L, False)
-        Dim Detail As New CustomerDetail With {.EntityID = Site.EntityID, .PriceListID = Prices.PriceListID}
+        Dim Detail As New CustomerDetail With {.EntityID = Site.EntityID, .PriceListID = Prices.PriceListID, .TaxRate = 10000}
         Detail.DBNew()
         Dim Fund As FinancialEntity = LockdownServiceTests.NewEntity("Collect Fund", FinancialEntity.EntityGroupEnum.SiteFund)
         Fund.CustomerID = Site.EntityID
@@ -49,8 +51,9 @@ Public Class CollectCommissaryPostingTests
         Dim Stocked As InventoryProduct = New InventoryProductList().NewInventoryProduct
         Stocked.ProductID = Soap.ProductID
         Stocked.InventoryID = Location.EntityID
+        Stocked.IsOnsiteItem = True
         Stocked.DBNew()
-        Dim Price As New ProductPrice With {.PriceListID = Prices.PriceListID, .ProductID = Soap.ProductID, .SitePrice = 300, .ResidentPrice = 300, .WebPrice = 300, .IsActive = True, .IsActiveWeb = True, .IsTaxable = False}
+        Dim Price As New ProductPrice With {.PriceListID = Prices.PriceListID, .ProductID = Soap.ProductID, .SitePrice = 300, .ResidentPrice = 300, .WebPrice = 300, .IsActive = True, .IsActiveWeb = True, .IsTaxable = True}
         Price.DBNew()
         ' Today's posting restriction, for every resident, auto-posting from midnight.
         Dim Autopost As Restriction = New RestrictionList().NewRestriction
@@ -73,19 +76,32 @@ Public Class CollectCommissaryPostingTests
         With Globals.GlobalSettings.UserOptions
             .DefaultSaleEntityID = Fund.EntityID
             .OnsiteCustomerID = Site.EntityID
+            .EnableOnsiteInventory = True
             .CollectCommissaryEnabled = True
             .CollectCommissaryServiceEndpoint = Service.Url
         End With
+        ' The store's tax on its list's taxable prices.
+        Detail.UpdateOnsiteTaxRate()
         Try
-            Dim Held As FinancialEntity = OpenSite.OpenEntity("HELD" & New Random().Next(100000, 999999), FinancialEntity.EntityGroupEnum.Resident, 2000)
-            Dim Unheld As FinancialEntity = OpenSite.OpenEntity("UNHELD" & New Random().Next(100000, 999999), FinancialEntity.EntityGroupEnum.Resident, 2000)
+            Dim Ordered As FinancialEntity = OpenSite.OpenEntity("ORDERED" & New Random().Next(100000, 999999), FinancialEntity.EntityGroupEnum.Resident, 2000)
+            Dim Allowed As FinancialEntity = OpenSite.OpenEntity("ALLOWED" & New Random().Next(100000, 999999), FinancialEntity.EntityGroupEnum.Resident, 2000)
             _Fixture.LogIn()
             Dim Own As New PreorderList
-            Own.AddPreorder(Soap, Unheld, Fund, Soap.OrderCode, 1, 0, False, Unheld.GetResidentPrices(Site), Site, Location.GetInventoryProducts)
+            For Each Resident As FinancialEntity In {Ordered, Allowed}
+                Own.AddPreorder(Soap, Resident, Fund, Soap.OrderCode, 1, 0, False, Resident.GetResidentPrices(Site), Site, Location.GetInventoryProducts)
+            Next
             Own.DBUpdate()
-            Service.Order(Held.GUIDRef, 501, "3306", 2)
-            Service.Order(Unheld.GUIDRef, 502, "3306", 2)
-            Service.PutOnHold(Held.GUIDRef, 501, 1000)
+            Service.Order(Ordered.GUIDRef, 501, "3306", 2)
+            Service.PutOnHold(Ordered.GUIDRef, 501, 1000)
+            Service.Order(Ordered.GUIDRef, 502, "3306", 2)
+            Service.PutOnHold(Ordered.GUIDRef, 502, 600)
+            Service.PutOnHold(Allowed.GUIDRef, 503, 500)
+            Dim OnHand = Function()
+                             Dim Accounts As New AccountList
+                             Accounts.DBFindInventoryAccounts(True, 0, Location.EntityID)
+                             Return Soap.GetQtyOnHand(Accounts, Location, Now.AddMinutes(1))
+                         End Function
+            Dim Stock As Integer = OnHand()
 
             ' Each minute's work of the service, until the posting is complete.
             Dim Minute As New LockdownService.LockdownService
@@ -102,27 +118,25 @@ Public Class CollectCommissaryPostingTests
             Assert.Equal(New Posting.Statuses() {Posting.Statuses.GettingCollectBalances, Posting.Statuses.ReadyToPostCollect, Posting.Statuses.SendingCollectPurchases,
                           Posting.Statuses.ReadyForLocalPost, Posting.Statuses.SendingCollectReceiptData, Posting.Statuses.Complete}, States.ToArray)
 
-            ' The held family's order: posted on the posting's collect invoice, charged to its hold.
+            ' Each line: whose, funded by whom, web or own, shipped; the 2 soaps on the hold that
+            ' couldn't cover their tax were reset.
             Dim Lines As New InvoiceDetailList
             Lines.DBFind(True, InvoiceDetailList.DBFindEnum.ByPostingID, Current.PostingID)
-            Dim WebLine As InvoiceDetail = Lines.Cast(Of InvoiceDetail).Single(Function(d) d.IsWebOrder)
-            Assert.Equal(Held.EntityID, CLng(WebLine.OrderEntityID))
-            Assert.Equal(501, WebLine.RemoteEntityID)
-            Assert.Equal(2, WebLine.QtyShipped)
-            Dim Charged As Xml.Linq.XElement = Service.Charged(Current.GuidRef).Single
+            Assert.Equal({"A 0 False 1", "A 501 True 2", "A 502 True 0", "B 503 False 1"},
+                         Lines.Cast(Of InvoiceDetail).Select(Function(d) If(d.OrderEntityID = Ordered.EntityID, "A", "B") & " " & d.RemoteEntityID & " " & d.IsWebOrder & " " & d.QtyShipped).OrderBy(Function(x) x).ToArray)
+            ' The holds charged: the covered web order and the allowance's purchase, with tax.
             Dim Field As Func(Of Xml.Linq.XElement, String, String) = Function(x, Name) x.Elements.Single(Function(e) e.Name.LocalName = Name).Value
-            Assert.Equal(Held.GUIDRef.ToString, Field(Charged, "ResidentGuid"))
-            Assert.Equal("600", Field(Charged, "Amount"))
-            Dim Receipt As Xml.Linq.XElement = Service.Receipts(Current.GuidRef).Single
-            Assert.Equal(Held.GUIDRef.ToString, Field(Receipt, "ResidentGuid"))
-            Assert.Equal("2", Field(Receipt, "Quantity"))
-            ' The other family had nothing on hold: its order was not taken; his own order was
-            ' posted locally.
-            Assert.DoesNotContain(Lines.Cast(Of InvoiceDetail), Function(d) d.OrderEntityID = Unheld.EntityID AndAlso d.IsWebOrder)
-            Own.DBFind(True, PreorderList.DBFindEnum.EntityUnposted, Unheld.EntityID)
-            Assert.Equal(0, Own.Count)
+            Assert.Equal({"501 660 " & Ordered.GUIDRef.ToString, "503 330 " & Allowed.GUIDRef.ToString},
+                         Service.Charged(Current.GuidRef).Select(Function(c) Field(c, "RemoteEntityID") & " " & Field(c, "Amount") & " " & Field(c, "ResidentGuid")).OrderBy(Function(x) x).ToArray)
+            Assert.Equal({"501 2", "502 0", "503 1"}, Service.Receipts(Current.GuidRef).Select(Function(r) Field(r, "RemoteEntityID") & " " & Field(r, "Quantity")).OrderBy(Function(x) x).ToArray)
+            ' The first resident paid for his own soap only; the second nothing; 4 soaps left stock.
+            Dim Residents As New FinancialEntityList
+            Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, "(" & Ordered.EntityID & "," & Allowed.EntityID & ")", Nothing, Nothing)
+            Assert.Equal({2000L - 330, 2000L}, {Ordered, Allowed}.Select(Function(r) CLng(Residents.Find(r.EntityID).GetPrimaryAccountBalance)))
+            Assert.Equal(Stock - 4, OnHand())
         Finally
             Globals.GlobalSettings.UserOptions.CollectCommissaryEnabled = False
+            Globals.GlobalSettings.UserOptions.EnableOnsiteInventory = False
             Service.Dispose()
         End Try
     End Sub
