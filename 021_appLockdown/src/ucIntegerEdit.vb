@@ -60,6 +60,18 @@ Public Class ucIntegerEdit
         End Set
     End Property
 
+    ''' <summary>Text given to the box sets its Value as leaving the box does, and shows as given.</summary>
+    Public Overrides Property Text() As String
+        Get
+            Return MyBase.Text
+        End Get
+        Set(ByVal Value As String)
+            MyBase.Text = Value
+            ucIntegerEdit_Leave(Me, EventArgs.Empty)
+            MyBase.Text = Value
+        End Set
+    End Property
+
     Public Property MaxValue() As Double
         Get
             Return Me._fMaxValue

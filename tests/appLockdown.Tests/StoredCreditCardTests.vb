@@ -95,6 +95,10 @@ Public Class StoredCreditCardTests
                                   If Pay Is Nothing OrElse Paid Then Return False
                                   Paid = True
                                   Busy = True
+                                  ' The work runs in the dialog watch's callback, which under Mono has the culture of
+                                  ' the timer's thread; the resident screen's bond total, whose timer may tick in the
+                                  ' charge's dialogs, reads its money text in the en-US culture.
+                                  Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
                                   Pay(DirectCast(f, frmStoredCardPayoff))
                                   Busy = False
                                   Return True
@@ -154,6 +158,51 @@ Public Class StoredCreditCardTests
                          End Sub)
     End Sub
 
+    ''' <summary>The site's gift card fund (on the residents' bank account) that card charges deposit to.</summary>
+    Private Shared Function GiftCardFund(ByVal Tag As String) As FinancialEntity
+        Dim GiftCards As New FinancialEntity With {.Name = "GIFT CARDS " & Tag, .EntityGroup = FinancialEntity.EntityGroupEnum.SiteFund, .IsActive = True, .PrimaryBankAccountID = OpenSite.Bank.BankAccountID}
+        GiftCards.OpenEntity(Globals.GlobalSettings.Database, 0, Nothing, "", False, Now, Now, "", 0, 0, False)
+        Globals.GlobalSettings.LoadSiteFunds()
+        ' As the login loads them (a bond payment names the facility the agency's restrictions give).
+        Globals.GlobalSettings.LoadPrimaryResidentRestrictions()
+        Globals.GlobalSettings.UserOptions.GiftCardEntityID = GiftCards.EntityID
+        Globals.GlobalSettings.UserOptions.CreditCardSiteCode = "CC" & Tag
+        Return GiftCards
+    End Function
+
+    ''' <summary>
+    ''' Bond CC Pay opens with what the bond owes in its amount box; a user who goes into the box,
+    ''' leaves it as it is and picks the card pays the bond off (this test's card service approving).
+    ''' </summary>
+    <Fact>
+    Public Sub BondCCPayPaysTheOwedAmountItsBoxOpensWith()
+        Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+        Dim Agency As FinancialEntity = OpenSite.OpenEntity("AGENCY " & Tag, FinancialEntity.EntityGroupEnum.SiteFund, 0)
+        GiftCardFund(Tag)
+        Dim BondID As Long
+        Dim Payer As FinancialEntity = BondedResident("CCO", Agency, BondID)
+        OnResidentScreen(Sub(Window, Screen, Cards, Deposits)
+                             CreditCard.StoreResidentCreditCard(Swipe("4111111111111111", "DOE/JANE"), Payer.GUIDRef)
+                             Cards.Approves = True
+                             Dim Shown As String = Nothing
+                             Dim Seen As New List(Of String)
+                             BondCCPay(Window, Screen, Payer, BondID, Seen, Sub(f)
+                                                                                 Dim Box As ucIntegerEdit = MainWindowTests.Find(Of ucIntegerEdit)(f, "nmBondPaymentAmount")
+                                                                                 Box.Focus()
+                                                                                 Shown = Box.Text
+                                                                                 Dim Card As UltraComboEditor = MainWindowTests.Find(Of UltraComboEditor)(f, "cmbStoredCC")
+                                                                                 Card.Focus()
+                                                                                 Card.SelectedIndex = 0
+                                                                                 MainWindowTests.Find(Of Button)(f, "cmdOK").PerformClick()
+                                                                             End Sub)
+                             Assert.Equal("500.00", Shown)
+                             Assert.True(Seen.Any(Function(s) s.Contains("The payment has been applied toward the bond.")), String.Join(vbLf, Seen))
+                             Dim Bonds As New TransactionList
+                             Bonds.DBFind(True, TransactionList.DBFindEnum.TransactionByID, BondID)
+                             Assert.Equal(0L, CLng(Bonds(0).GetBondOwedAmount))
+                         End Sub)
+    End Sub
+
     ''' <summary>
     ''' Bond CC Pay charges part of the bond to the stored card: while the card service declines, the
     ''' decline shows and nothing is written (the bond still owes it all, no deposit, the payment
@@ -165,14 +214,7 @@ Public Class StoredCreditCardTests
     Public Sub BondCCPayPaysTheBondPartOnlyWhenTheCardServiceApproves()
         Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
         Dim Agency As FinancialEntity = OpenSite.OpenEntity("AGENCY " & Tag, FinancialEntity.EntityGroupEnum.SiteFund, 0)
-        ' The gift card fund, on the residents' bank account.
-        Dim GiftCards As New FinancialEntity With {.Name = "GIFT CARDS " & Tag, .EntityGroup = FinancialEntity.EntityGroupEnum.SiteFund, .IsActive = True, .PrimaryBankAccountID = OpenSite.Bank.BankAccountID}
-        GiftCards.OpenEntity(Globals.GlobalSettings.Database, 0, Nothing, "", False, Now, Now, "", 0, 0, False)
-        Globals.GlobalSettings.LoadSiteFunds()
-        ' As the login loads them (a bond payment names the facility the agency's restrictions give).
-        Globals.GlobalSettings.LoadPrimaryResidentRestrictions()
-        Globals.GlobalSettings.UserOptions.GiftCardEntityID = GiftCards.EntityID
-        Globals.GlobalSettings.UserOptions.CreditCardSiteCode = "CC" & Tag
+        Dim GiftCards As FinancialEntity = GiftCardFund(Tag)
         Dim BondID As Long
         Dim Payer As FinancialEntity = BondedResident("CCP", Agency, BondID)
         OnResidentScreen(Sub(Window, Screen, Cards, Deposits)
