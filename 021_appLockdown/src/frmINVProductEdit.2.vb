@@ -712,6 +712,8 @@ Partial Public Class frmINVProductEdit
             Next
             prices.DBUpdate()
         End If
+        ' The site's product lists (Verify Orders' scans, order imports) hold the saved product at once.
+        GlobalSettings.UpdateSiteProducts(_Product.ProductID, _Product.IsActive)
 
         If _MultipleEntry Then
             NewMultipleEntryPrep()

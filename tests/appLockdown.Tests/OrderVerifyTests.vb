@@ -52,13 +52,19 @@ Public Class OrderVerifyTests
         End Try
     End Sub
 
+    ''' <summary>The site has an inventory location, as Verify Orders and the Products screen need.</summary>
+    Private Shared Sub HaveInventoryLocation()
+        If Globals.GlobalSettings.InventoryLocations.Count = 0 Then OpenSite.OpenEntity("Main Warehouse", FinancialEntity.EntityGroupEnum.Inventory, 0)
+        Globals.GlobalSettings.LoadInventoryLocations()
+    End Sub
+
     ''' <summary>
     ''' On a warehouse, a customer (code Tag, TF orders taken from Folder) with its price list, and two
     ''' products priced on it only ($2.40 and $1.15; order codes Code and Code + 1), each with 10 in
     ''' stock at the warehouse and the UPC Tag & 0 or Tag & 1.
     ''' </summary>
     Private Shared Function NewImportingCustomer(ByVal Tag As String, ByVal Folder As String, ByRef Code As Integer) As FinancialEntity
-        If Globals.GlobalSettings.InventoryLocations.Count = 0 Then OpenSite.OpenEntity("Main Warehouse", FinancialEntity.EntityGroupEnum.Inventory, 0)
+        HaveInventoryLocation()
         Globals.GlobalSettings.LoadSiteProducts()
         Dim Location As FinancialEntity = Globals.GlobalSettings.InventoryLocations(0)
         ' The customer with its price list, import format and folder.
@@ -166,6 +172,53 @@ Public Class OrderVerifyTests
             Window.Close()
             Globals.GlobalSettings.UserOptions.IsWarehouse = False
             Directory.Delete(Folder, True)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A product saved on Products › New with a UPC is known to Verify Orders in the same session
+    ''' (the Products screen left open): its scan on an order without it says "Item not on order".
+    ''' </summary>
+    <Fact>
+    Public Sub AProductSavedOnProductsIsKnownToVerifyOrdersScan()
+        Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+        HaveInventoryLocation()
+        Dim Window As New ScreenEntries
+        Dim Handled As New List(Of Form)
+        Try
+            ' The product described and coded, its UPC scanned into the UPC dialog's input box, saved.
+            Window.OnDialog = Function(f As Form)
+                                  If Handled.Contains(f) Then Return True
+                                  Handled.Add(f)
+                                  If TypeOf f Is frmINVProductEdit Then
+                                      MainWindowTests.Find(Of Control)(f, "txtShortDescription").Text = "MINTS " & Tag
+                                      MainWindowTests.Find(Of ucIntegerEdit)(f, "nmCode").Value = CommissaryCycleTests.FreeCode(1)
+                                      CommissaryCycleTests.Handle(f, "cmdUPC_Click")
+                                      CommissaryCycleTests.Handle(f, "cmdSave_Click")
+                                  ElseIf TypeOf f Is frmINVProductUPC Then
+                                      CommissaryCycleTests.Handle(f, "cmdNew_Click")
+                                      CommissaryCycleTests.Handle(f, "CmdClose_Click")
+                                  ElseIf f.GetType Is GetType(Form) Then
+                                      f.Controls.OfType(Of TextBox).Single.Text = Tag
+                                      f.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+                                  Else
+                                      Return False
+                                  End If
+                                  Return True
+                              End Function
+            Window.Watch(Sub()
+                             ReportScreenTests.ClickMenu(Window.MainForm, "Products")
+                             CommissaryCycleTests.Handle(Window.TopScreen(), "cmdNew_Click")
+                         End Sub)
+            Window.OnDialog = Nothing
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Verify Orders"))
+            Dim Screen As ucOrderVerify = DirectCast(Window.TopScreen(), ucOrderVerify)
+            MainWindowTests.Find(Of TextBox)(Screen, "txtUPC").Text = Tag
+            CommissaryCycleTests.Handle(Screen, "txtUPC_KeyPress", New KeyPressEventArgs(ChrW(13)))
+            Assert.Equal("Item not on order: MINTS " & Tag, MainWindowTests.Find(Of Infragistics.Win.Misc.UltraLabel)(Screen, "lblPopup").Text)
+        Finally
+            CommissaryCycleTests.CloseScreens(Window)
+            Window.Close()
         End Try
     End Sub
 
