@@ -12,6 +12,18 @@ Public Class EmailConnectorTests
     End Sub
 
     ''' <summary>
+    ''' Stops the connection as the service does and waits for its request-fill threads to end: one
+    ''' still in its pass would log in again to the site the next test class opens.
+    ''' </summary>
+    Private Shared Sub StopConnection(ByVal Connection As EmailConnector.ServerConnection)
+        Connection.StopThread()
+        Dim Threads As Dictionary(Of Integer, Threading.Thread) = CType(GetType(EmailConnector.ServerConnection).GetField("_RequestFillDict", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Connection), Dictionary(Of Integer, Threading.Thread))
+        For Each Fill As Threading.Thread In Threads.Values.ToArray
+            Fill.Join(60000)
+        Next
+    End Sub
+
+    ''' <summary>
     ''' A ServerConnection, started as RemoteConnector starts one per repeater address, logs in,
     ''' registers its site with the repeater (INFO line) and answers a repeater's request.
     ''' </summary>
@@ -38,7 +50,7 @@ Public Class EmailConnectorTests
                 Assert.Equal("RESULT;BAL2;" & Globals.GlobalSettings.UserOptions.PhoneSiteCode & ";GETACTUALBALANCE;1875", Reader.ReadString())
             End Using
         Finally
-            Connection.StopThread()
+            StopConnection(Connection)
             Repeater.Stop()
         End Try
     End Sub
@@ -91,7 +103,7 @@ Public Class EmailConnectorTests
                     Assert.Equal("RESULT;CARD5;" & Globals.GlobalSettings.UserOptions.PhoneSiteCode & ";CHARGERESIDENTCARD;1", Reader.ReadString())
                 End Using
             Finally
-                Connection.StopThread()
+                StopConnection(Connection)
                 Repeater.Stop()
             End Try
             Assert.Equal(2500L, Resident.GetPrimaryAccountBalance())
