@@ -147,6 +147,16 @@ Public Class CommissaryCycleTests
         Dim PostNow As Boolean
         Dim Missing As CreditReason = Nothing
         Dim Damaged As CreditReason = Nothing
+        ' A local credit reason for a normal credit, saved; whether it credits inventory.
+        Dim NewReason = Function(Name As String, CreditsInventory As Boolean)
+                            Dim Reason As CreditReason = New CreditReasonList().NewCreditReason
+                            Reason.CodeDescription = Name & " " & Goods.Vendor.Name
+                            Reason.CreditReasonType = CreditReason.CreditReasonTypes.Local
+                            Reason.CreditType = CreditReason.CreditTypes.NormalCredit
+                            Reason.IsCreditInventory = CreditsInventory
+                            Reason.DBNew()
+                            Return Reason
+                        End Function
         Try
             Window.OnDialog = Function(f As Form)
                                   Shown.Add(MessageOf(f))
@@ -226,12 +236,7 @@ Public Class CommissaryCycleTests
             ' Orders › Credit Orders: one soap of the first resident's order credited for a
             ' reason that credits inventory, picked in its row (the site has reasons, so one is
             ' required), and posted.
-            Damaged = New CreditReasonList().NewCreditReason
-            Damaged.CodeDescription = "DAMAGED " & Goods.Vendor.Name
-            Damaged.CreditReasonType = CreditReason.CreditReasonTypes.Local
-            Damaged.CreditType = CreditReason.CreditTypes.NormalCredit
-            Damaged.IsCreditInventory = True
-            Damaged.DBNew()
+            Damaged = NewReason("DAMAGED", True)
             Window.Watch(Sub()
                              ClickItem(Window, "Credit Orders")
                              Dim Screen As ucResidentOrders = DirectCast(Window.TopScreen(), ucResidentOrders)
@@ -274,12 +279,7 @@ Public Class CommissaryCycleTests
             ' Orders › Mass Credit offers the invoice posted by Post (the finalized one): its soap
             ' credited for a reason that does not credit inventory, confirmed, and posted on
             ' Credit Orders.
-            Missing = New CreditReasonList().NewCreditReason
-            Missing.CodeDescription = "MISSING " & Goods.Vendor.Name
-            Missing.CreditReasonType = CreditReason.CreditReasonTypes.Local
-            Missing.CreditType = CreditReason.CreditTypes.NormalCredit
-            Missing.IsCreditInventory = False
-            Missing.DBNew()
+            Missing = NewReason("MISSING", False)
             Dim Offered As New List(Of Long)
             Dim Told As New List(Of String)
             Dim Crediting As Boolean = False
