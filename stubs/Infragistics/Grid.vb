@@ -1507,7 +1507,8 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             Inherits DataGridViewComboBoxCell
             Public Overrides Function ParseFormattedValue(formattedValue As Object, cellStyle As DataGridViewCellStyle, formattedValueTypeConverter As TypeConverter, valueTypeConverter As TypeConverter) As Object
                 Dim it As ValueListItem = Items.OfType(Of ValueListItem).FirstOrDefault(Function(i) Equals(i.DisplayText, formattedValue))
-                Return If(it Is Nothing, MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter), it.DataValue)
+                ' The drop-down offers only the list's items: a text that is none (the list closed with no pick) leaves the value as it was.
+                Return If(it Is Nothing, Value, it.DataValue)
             End Function
             Protected Overrides Function GetFormattedValue(value As Object, rowIndex As Integer, ByRef cellStyle As DataGridViewCellStyle, valueTypeConverter As TypeConverter, formattedValueTypeConverter As TypeConverter, context As DataGridViewDataErrorContexts) As Object
                 Dim it As ValueListItem = Items.OfType(Of ValueListItem).FirstOrDefault(Function(i) ValueListItemsCollection.SameValue(i.DataValue, value))
@@ -2106,6 +2107,8 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             If Not _keyPressRaised Then MyBase.OnKeyPress(e)
         End Sub
         Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
+            ' Tab moves to the next shown cell in display order (Mono's view steps onto a hidden column and leaves no current cell).
+            If e.KeyCode = Keys.Tab AndAlso Not e.Control AndAlso MoveCell(If(e.Shift, -1, 1)) Then Return True
             ' Let the form see the keys first, as the program's KeyDown handlers drive the navigation.
             Return MyBase.ProcessDataGridViewKey(e)
         End Function

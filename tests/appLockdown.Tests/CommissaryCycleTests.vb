@@ -128,11 +128,11 @@ Public Class CommissaryCycleTests
     ''' On a site selling onsite stock: a purchase order written and received raises the stock on
     ''' hand; two residents' orders entered on Edit Orders, the first posted as it is saved, the
     ''' second by Post, each become an invoice that bills the resident the total with tax, marks
-    ''' the order's lines posted and takes the units out of stock; a line credited for a reason
-    ''' picked in the grid that credits inventory pays the resident back and puts its units back
-    ''' in stock; Orders › Reports shows each invoice's lines; Mass Credit credits the other
-    ''' invoice's line for a reason that does not credit inventory: the resident is paid back, the
-    ''' stock stays.
+    ''' the order's lines posted and takes the units out of stock; two lines credited on one
+    ''' screen, each for the reason picked in its row, pay the resident back, and only the line
+    ''' whose reason credits inventory puts its units back in stock; Orders › Reports shows each
+    ''' invoice's lines; Mass Credit credits the other invoice's line for a reason that does not
+    ''' credit inventory: the resident is paid back, the stock stays.
     ''' </summary>
     <Fact>
     Public Sub StockIsBoughtReceivedAndSoldToResidentsWhoseOrdersArePostedAndCredited()
@@ -233,26 +233,33 @@ Public Class CommissaryCycleTests
             Assert.Equal({Stocked(0) - 3, Stocked(1) - 1}, Goods.Products.Select(Function(p) Goods.OnHand(p)))
             CloseScreens(Window)
 
-            ' Orders › Credit Orders: one soap of the first resident's order credited for a
-            ' reason that credits inventory, picked in its row (the site has reasons, so one is
-            ' required), and posted.
+            ' Orders › Credit Orders: the first resident's two lines credited on one screen with the
+            ' keyboard, each for the reason picked in its row by its first letter (the site has
+            ' reasons, so one is required): a soap for one that credits inventory, then Tab on to
+            ' the comb's row, the comb for one that does not, its reason cell first passed by with
+            ' no pick. Posted, both are paid back; only the soap returns to stock.
             Damaged = NewReason("DAMAGED", True)
+            Missing = NewReason("MISSING", False)
             Window.Watch(Sub()
                              ClickItem(Window, "Credit Orders")
                              Dim Screen As ucResidentOrders = DirectCast(Window.TopScreen(), ucResidentOrders)
                              Screen.GetType.GetMethod("UcAccountFind1_ResidentSelected", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Screen, {Buyers(0), True})
                              Dim Credit As Control = Window.TopScreen()
-                             Dim Soap As UltraGridRow = Rows(Credit, "gridTransactions").Single(Function(r) CInt(r.Cells("ProductID").Value) = Goods.Products(0).ProductID)
-                             Soap.Cells("QtyPendingCredit").Value = 1
-                             ' The reasons shown, and the row's reason picked in its drop-down by its first letter.
+                             Dim Grid As UltraGrid = MainWindowTests.Find(Of UltraGrid)(Credit, "gridTransactions")
+                             Dim Comb As UltraGridRow = Rows(Credit, "gridTransactions").Single(Function(r) CInt(r.Cells("ProductID").Value) = Goods.Products(1).ProductID)
                              Handle(Credit, "lblShowCreditReasons_Click")
-                             Soap.Cells("CreditReasonDisplay").Activate()
-                             Press(MainWindowTests.Find(Of UltraGrid)(Credit, "gridTransactions"), "D" & vbTab)
+                             Grid.Focus()
+                             Rows(Credit, "gridTransactions").Single(Function(r) CInt(r.Cells("ProductID").Value) = Goods.Products(0).ProductID).Cells("QtyPendingCredit").Activate()
+                             ' Credit, Qty, Description, Reason; then Price, Prior, Item, Credit of the next row.
+                             Press(Grid, "1" & vbTab & vbTab & vbTab & "D" & vbTab & vbTab & vbTab & vbTab & "1" & vbTab & vbTab & vbTab & vbTab)
+                             Comb.Cells("CreditReasonDisplay").Activate()
+                             Press(Grid, "M" & vbTab)
                              Handle(Credit, "cmdSave_Click")
                              Handle(Screen, "cmdSend_Click")
                          End Sub)
-            Assert.Equal(2000L - 665 + 270, CLng(Buyers(0).GetPrimaryAccountBalance))
+            Assert.Equal(2000L - 665 + 270 + 125, CLng(Buyers(0).GetPrimaryAccountBalance))
             Assert.Equal({Stocked(0) - 2, Stocked(1) - 1}, Goods.Products.Select(Function(p) Goods.OnHand(p)))
+            Assert.Equal(2, Shown.Count)
             CloseScreens(Window)
 
             ' Orders › Reports: each sale viewed with its residents' lines.
@@ -279,7 +286,6 @@ Public Class CommissaryCycleTests
             ' Orders › Mass Credit offers the invoice posted by Post (the finalized one): its soap
             ' credited for a reason that does not credit inventory, confirmed, and posted on
             ' Credit Orders.
-            Missing = NewReason("MISSING", False)
             Dim Offered As New List(Of Long)
             Dim Told As New List(Of String)
             Dim Crediting As Boolean = False
