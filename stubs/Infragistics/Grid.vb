@@ -692,16 +692,24 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             Me.New(key)
             GroupID = id
         End Sub
+        Public Sub New(key As String, index As Integer, valueList As Object, id As Integer, position As Integer, level As Integer)
+            Me.New(key)
+            GroupID = id
+            GroupPosition = position
+        End Sub
         Public Sub New(key As String, index As Integer)
             Me.New(key)
         End Sub
-        Public Sub New(key As String, index As Integer, valueList As Object, id As Integer, sortIndex As Integer, a As Integer, b As Integer, sortIndicator As SortIndicator, flag As Boolean)
+        Public Sub New(key As String, index As Integer, valueList As Object, id As Integer, position As Integer, a As Integer, b As Integer, sortIndicator As SortIndicator, flag As Boolean)
             Me.New(key)
             _sort = sortIndicator
             GroupID = id
+            GroupPosition = position
         End Sub
         ''' <summary>The designer's group of the column (0 none): a band with groups shows only its groups' columns.</summary>
         Friend GroupID As Integer
+        ''' <summary>The column's place in its group, as the designer gives it.</summary>
+        Friend GroupPosition As Integer
 
         Public Property Key As String
         Public Property Band As UltraGridBand
@@ -846,7 +854,9 @@ Namespace Global.Infragistics.Win.UltraWinGrid
                 If a.TextHAlign <> HAlign.Default Then v.DefaultCellStyle.Alignment = CType(a.Alignment, DataGridViewContentAlignment)
             End If
             If _activation = Activation.Disabled Then v.DefaultCellStyle.ForeColor = SystemColors.GrayText
-            If Header.VisiblePosition >= 0 AndAlso grid IsNot Nothing AndAlso grid.Columns.Count > 0 Then
+            If Band IsNot Nothing AndAlso Band.Groups.Count > 0 Then
+                grid?.OrderGroupColumns(Band)
+            ElseIf Header.VisiblePosition >= 0 AndAlso grid IsNot Nothing AndAlso grid.Columns.Count > 0 Then
                 v.DisplayIndex = Math.Min(Header.VisiblePosition, grid.Columns.Count - 1)
             End If
         End Sub
@@ -1461,6 +1471,9 @@ Namespace Global.Infragistics.Win.UltraWinGrid
                 For Each col As UltraGridColumn In DisplayLayout.Bands(0).Columns
                     If col.SortIndicator = SortIndicator.Ascending OrElse col.SortIndicator = SortIndicator.Descending Then SortBy(col, col.SortIndicator)
                 Next
+                ' Mono's view makes the first column by index current (and scrolls to it when the row changes); the grid starts on the first shown one.
+                Dim first As DataGridViewColumn = MyBase.Columns.Cast(Of DataGridViewColumn)().Where(Function(x) x.Visible).OrderBy(Function(x) x.DisplayIndex).FirstOrDefault()
+                If CurrentCell IsNot Nothing AndAlso first IsNot Nothing Then CurrentCell = MyBase.Rows(CurrentCell.RowIndex).Cells(first.Index)
                 ClearSelection()
             Finally
                 _binding = False
@@ -1493,7 +1506,7 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             ElseIf col.DataType Is GetType(Byte()) OrElse GetType(Image).IsAssignableFrom(col.DataType) Then
                 v = New DataGridViewImageColumn()
             Else
-                v = New DataGridViewTextBoxColumn()
+                v = New DataGridViewTextBoxColumn() With {.CellTemplate = New TextCell()}
             End If
             v.Name = col.Key
             If col.IsBound Then v.DataPropertyName = col.Key
@@ -1501,6 +1514,16 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             col.View = v
             Return v
         End Function
+
+        ''' <summary>A text cell left with its text unchanged keeps its value, as Infragistics commits no edit that changed nothing (Mono's view parses the shown text back, and a money format such as $0.00 is no Double).</summary>
+        Private Class TextCell
+            Inherits DataGridViewTextBoxCell
+            Public Overrides Function ParseFormattedValue(formattedValue As Object, cellStyle As DataGridViewCellStyle, formattedValueTypeConverter As TypeConverter, valueTypeConverter As TypeConverter) As Object
+                Dim editor As IDataGridViewEditingControl = TryCast(DataGridView?.EditingControl, IDataGridViewEditingControl)
+                If IsInEditMode AndAlso editor IsNot Nothing AndAlso Not editor.EditingControlValueChanged Then Return Value
+                Return MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter)
+            End Function
+        End Class
 
         ''' <summary>A value-list cell holds the DataValue of the item picked in its drop-down and shows the item's text (Mono's combo cell shows, selects and parses the text alone).</summary>
         Private Class ValueListCell
@@ -1551,6 +1574,19 @@ Namespace Global.Infragistics.Win.UltraWinGrid
                 _binding = False
             End Try
             col.Apply()
+        End Sub
+
+        ''' <summary>A band with groups shows its groups' columns group by group, each column at its place in its group.</summary>
+        Friend Sub OrderGroupColumns(band As UltraGridBand)
+            Dim groups As List(Of UltraGridGroup) = band.Groups.All.Cast(Of UltraGridGroup)().ToList()
+            ' The hidden columns go last: Mono's view counts their widths when it scrolls to a cell.
+            Dim grouped As List(Of DataGridViewColumn) = band.Columns.Cast(Of UltraGridColumn)().Where(Function(c) c.View IsNot Nothing AndAlso c.View.DataGridView Is Me AndAlso c.View.Visible AndAlso groups.Any(Function(g) g.ID = c.GroupID)).OrderBy(Function(c) groups.FindIndex(Function(g) g.ID = c.GroupID)).ThenBy(Function(c) c.GroupPosition).Select(Function(c) c.View).ToList()
+            Dim order As List(Of DataGridViewColumn) = grouped.Concat(MyBase.Columns.Cast(Of DataGridViewColumn)().Except(grouped).OrderBy(Function(v) v.DisplayIndex)).ToList()
+            If Enumerable.Range(0, order.Count).All(Function(i) order(i).DisplayIndex = i) Then Return
+            ' Mono's view sorts and renumbers all columns when one's display index is set (a tie falls either way): each column in turn is set past the last.
+            For i As Integer = 0 To order.Count - 1
+                order(i).DisplayIndex = order.Count + i
+            Next
         End Sub
 
         Friend Sub SortBy(col As UltraGridColumn, indicator As SortIndicator)
@@ -1890,7 +1926,8 @@ Namespace Global.Infragistics.Win.UltraWinGrid
                 If pos < 0 Then pos = order.Count - 1 : r -= 1
                 If r < 0 OrElse r >= MyBase.Rows.Count Then Return False
             Loop Until MyBase.Rows(r).Visible
-            EndEdit()
+            ' An edit that can't be committed (its Data Error shown) keeps the cell, as Infragistics does.
+            If Not EndEdit() Then Return True
             CurrentCell = MyBase.Rows(r).Cells(order(pos).Index)
             Return True
         End Function
@@ -2009,6 +2046,7 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             End If
         End Sub
         Protected Overrides Sub OnDataError(displayErrorDialogIfNoHandler As Boolean, e As DataGridViewDataErrorEventArgs)
+            Dim focused As Boolean = ContainsFocus
             Dim d As New CellDataErrorEventArgs()
             RaiseEvent CellDataError(Me, d)
             e.ThrowException = False
@@ -2018,6 +2056,8 @@ Namespace Global.Infragistics.Win.UltraWinGrid
                 RaiseEvent [Error](Me, x)
                 If Not x.Cancel Then MessageBox.Show(x.ErrorText, "Data Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End If
+            ' The grid takes back the focus its closed editor had (Mono gives it to no control after the box), so the keys go on to it.
+            If d.RestoreOriginalValue AndAlso focused Then Focus()
         End Sub
         Protected Overrides Sub OnCellContentClick(e As DataGridViewCellEventArgs)
             MyBase.OnCellContentClick(e)

@@ -184,6 +184,7 @@ Public Class CommissaryCycleTests
             ' Inventory › Receive: the vendor's order opened from the list, all it ordered received.
             Dim Stocked As Integer() = Goods.Products.Select(Function(p) Goods.OnHand(p) + 24).ToArray
             Dim Received As List(Of String) = Nothing
+            Dim TabbedTo As New List(Of String)
             Window.Watch(Sub()
                              ClickItem(Window, "INVReceive")
                              Dim Orders As Control = Window.TopScreen()
@@ -191,12 +192,18 @@ Public Class CommissaryCycleTests
                              Handle(Orders, "gridPriceLists_DoubleClick")
                              Dim Receive As Control = Window.TopScreen()
                              Received = Rows(Receive, "gridPO").Select(Function(r) CStr(r.Cells("Code").Value)).ToList
+                             ' Each line's units received typed, then Tab on to its unit cost (the group's next column).
+                             Dim Grid As UltraGrid = MainWindowTests.Find(Of UltraGrid)(Receive, "gridPO")
+                             Grid.Focus()
                              For Each r As UltraGridRow In Rows(Receive, "gridPO")
-                                 r.Cells("UnitsReceived").Value = 2
+                                 r.Cells("UnitsReceived").Activate()
+                                 Press(Grid, "2" & vbTab)
+                                 TabbedTo.Add(Grid.ActiveCell.Column.Key)
                              Next
                              Handle(Receive, "cmdSave_Click")
                          End Sub)
             Assert.Equal(Goods.Products.Select(Function(p) CStr(p.OrderCode)), Received)
+            Assert.Equal({"UnitCost", "UnitCost"}, TabbedTo)
             Assert.Equal(Stocked, Goods.Products.Select(Function(p) Goods.OnHand(p)))
             CloseScreens(Window)
 
@@ -237,7 +244,8 @@ Public Class CommissaryCycleTests
             ' keyboard, each for the reason picked in its row by its first letter (the site has
             ' reasons, so one is required): a soap for one that credits inventory, then Tab on to
             ' the comb's row, the comb for one that does not, its reason cell first passed by with
-            ' no pick. Posted, both are paid back; only the soap returns to stock.
+            ' no pick; the soap's reason entered again and left by Escape before one click on the
+            ' comb's reason. Posted, both are paid back; only the soap returns to stock.
             Damaged = NewReason("DAMAGED", True)
             Missing = NewReason("MISSING", False)
             Window.Watch(Sub()
@@ -250,9 +258,11 @@ Public Class CommissaryCycleTests
                              Handle(Credit, "lblShowCreditReasons_Click")
                              Grid.Focus()
                              LineOf(Goods.Products(0)).Cells("QtyPendingCredit").Activate()
-                             ' Credit, Qty, Description, Reason; then Price, Prior, Item, Credit of the next row.
-                             Press(Grid, "1" & vbTab & vbTab & vbTab & "D" & vbTab & vbTab & vbTab & vbTab & "1" & vbTab & vbTab & vbTab & vbTab)
-                             LineOf(Goods.Products(1)).Cells("CreditReasonDisplay").Activate()
+                             ' Credit, Reason; then Item, Description, Price, Qty, Prior, Credit and Reason of the next row.
+                             Press(Grid, "1" & vbTab & "D" & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "1" & vbTab & vbTab)
+                             Click(Grid, LineOf(Goods.Products(0)).Cells("CreditReasonDisplay"))
+                             Press(Grid, ChrW(Keys.Escape))
+                             Click(Grid, LineOf(Goods.Products(1)).Cells("CreditReasonDisplay"))
                              Press(Grid, "M" & vbTab)
                              Handle(Credit, "cmdSave_Click")
                              Handle(Screen, "cmdSend_Click")
@@ -392,9 +402,9 @@ Public Class CommissaryCycleTests
     ''' first to the keys the controls process (Tab), else given to the focused editor (or the grid)
     ''' as its key-down and character messages.
     ''' </summary>
-    Private Shared Sub Press(ByVal Grid As UltraGrid, ByVal Typed As String)
+    Friend Shared Sub Press(ByVal Grid As UltraGrid, ByVal Typed As String)
         For Each k As Char In Typed
-            Dim Target As Control = If(Grid.IsCurrentCellInEditMode AndAlso Grid.EditingControl.Focused, Grid.EditingControl, Grid)
+            Dim Target As Control = If(Grid.IsCurrentCellInEditMode AndAlso Grid.EditingControl IsNot Nothing AndAlso Grid.EditingControl.Focused, Grid.EditingControl, Grid)
             Dim Down As Message = Message.Create(Target.Handle, &H100, New IntPtr(AscW(k)), IntPtr.Zero)
             If Target.PreProcessControlMessage(Down) = PreProcessControlState.MessageProcessed Then Continue For
             For Each m As Message In {Down, Message.Create(Target.Handle, &H102, New IntPtr(AscW(k)), IntPtr.Zero)}
@@ -402,6 +412,17 @@ Public Class CommissaryCycleTests
             Next
             Application.DoEvents()
         Next
+    End Sub
+
+    ''' <summary>A click of the left button in the middle of the cell, as the grid's window gets it.</summary>
+    Private Shared Sub Click(ByVal Grid As UltraGrid, ByVal Cell As UltraGridCell)
+        Dim View As DataGridView = Grid
+        Dim Box As System.Drawing.Rectangle = View.GetCellDisplayRectangle(View.Columns(Cell.Column.Key).Index, Cell.Row.Index, False)
+        Dim At As New IntPtr((Box.Y + Box.Height \ 2) << 16 Or (Box.X + Box.Width \ 2))
+        For Each Msg As Integer In {&H201, &H202}
+            GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Grid, {Message.Create(Grid.Handle, Msg, New IntPtr(If(Msg = &H201, 1, 0)), At)})
+        Next
+        Application.DoEvents()
     End Sub
 
     ''' <summary>The resident's sales invoices (credits left out).</summary>

@@ -97,7 +97,10 @@ Public Class ProductOrderScreenTests
             If Row Is Nothing Then Return True
             Handled.Add(f)
             Row.Cells("Use").Value = True
-            Row.Cells("ResidentPrice").Value = 2.75
+            ' From the Use check box, Tab on past Out Of Stock, Code and Description through the site
+            ' price, left as it is, to the resident price, typed.
+            Row.Cells("Use").Activate()
+            CommissaryCycleTests.Press(Grid, vbTab & vbTab & vbTab & vbTab & vbTab & "2.75" & vbTab)
             Handle(f, "cmdSave_Click")
             Steps.Add("price")
         ElseIf f.GetType.Name = "MessageBoxForm" AndAlso CStr(f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)).StartsWith("Historical reports") Then
