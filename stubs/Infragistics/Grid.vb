@@ -1472,7 +1472,7 @@ Namespace Global.Infragistics.Win.UltraWinGrid
                     If col.SortIndicator = SortIndicator.Ascending OrElse col.SortIndicator = SortIndicator.Descending Then SortBy(col, col.SortIndicator)
                 Next
                 ' Mono's view makes the first column by index current (and scrolls to it when the row changes); the grid starts on the first shown one.
-                Dim first As DataGridViewColumn = MyBase.Columns.Cast(Of DataGridViewColumn)().Where(Function(x) x.Visible).OrderBy(Function(x) x.DisplayIndex).FirstOrDefault()
+                Dim first As DataGridViewColumn = ShownColumns().FirstOrDefault()
                 If CurrentCell IsNot Nothing AndAlso first IsNot Nothing Then CurrentCell = MyBase.Rows(CurrentCell.RowIndex).Cells(first.Index)
                 ClearSelection()
             Finally
@@ -1915,10 +1915,14 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             End Select
             Return False
         End Function
+        ''' <summary>The shown columns, in the order the grid shows them.</summary>
+        Private Function ShownColumns() As List(Of DataGridViewColumn)
+            Return MyBase.Columns.Cast(Of DataGridViewColumn)().Where(Function(x) x.Visible).OrderBy(Function(x) x.DisplayIndex).ToList()
+        End Function
         Private Function MoveCell(direction As Integer) As Boolean
             If CurrentCell Is Nothing Then Return False
             Dim r As Integer = CurrentCell.RowIndex, c As Integer = CurrentCell.ColumnIndex
-            Dim order As List(Of DataGridViewColumn) = MyBase.Columns.Cast(Of DataGridViewColumn)().Where(Function(x) x.Visible).OrderBy(Function(x) x.DisplayIndex).ToList()
+            Dim order As List(Of DataGridViewColumn) = ShownColumns()
             Dim pos As Integer = order.FindIndex(Function(x) x.Index = c)
             Do
                 pos += direction
