@@ -2030,6 +2030,11 @@ Namespace Global.Infragistics.Win.UltraWinGrid
         Protected Overrides Sub OnCellValueChanged(e As DataGridViewCellEventArgs)
             MyBase.OnCellValueChanged(e)
             If _binding OrElse _settingValue OrElse e.RowIndex < 0 Then Return
+            ' Mono's view sets the edited value again on each commit: one that leaves it as it was is no update.
+            If IsCurrentCellInEditMode AndAlso CurrentCell.RowIndex = e.RowIndex AndAlso CurrentCell.ColumnIndex = e.ColumnIndex Then
+                If Equals(CurrentCell.Value, _editStartValue) Then Return
+                _editStartValue = CurrentCell.Value
+            End If
             Dim cell As UltraGridCell = CellAt(e.RowIndex, e.ColumnIndex)
             If cell IsNot Nothing Then RaiseEvent AfterCellUpdate(Me, New CellEventArgs(cell))
         End Sub
@@ -2150,7 +2155,16 @@ Namespace Global.Infragistics.Win.UltraWinGrid
         Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
             If Not _keyPressRaised Then MyBase.OnKeyPress(e)
         End Sub
+        ''' <summary>Drops the edit; the grid takes back the focus its closed editor had (Mono's view leaves it to no control), so the keys go on to it.</summary>
+        Public Shadows Function CancelEdit() As Boolean
+            Dim focused As Boolean = ContainsFocus
+            MyBase.CancelEdit()
+            If focused AndAlso Not ContainsFocus Then Focus()
+            Return True
+        End Function
         Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
+            ' Escape drops the edit as the view's own key does, the grid keeping the focus.
+            If e.KeyCode = Keys.Escape AndAlso IsCurrentCellInEditMode Then Return CancelEdit()
             ' Tab moves to the next shown cell in display order (Mono's view steps onto a hidden column and leaves no current cell).
             If e.KeyCode = Keys.Tab AndAlso Not e.Control AndAlso MoveCell(If(e.Shift, -1, 1)) Then Return True
             ' Let the form see the keys first, as the program's KeyDown handlers drive the navigation.

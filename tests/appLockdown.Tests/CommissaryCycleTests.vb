@@ -165,15 +165,19 @@ Public Class CommissaryCycleTests
                                   f.Controls.Cast(Of Control).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = If(PostNow, "Yes", "No")).PerformClick()
                                   Return True
                               End Function
-            ' Inventory › Purchase: the vendor's products listed, 2 units (of 12) of each bought.
+            ' Inventory › Purchase: the vendor's products listed, 2 units (of 12) of each bought, typed
+            ' after a 5 dropped by Escape and a letter the screen refuses.
             Window.Watch(Sub()
                              ClickItem(Window, "INVPurchase")
                              Dim Purchase As Control = Window.TopScreen()
                              Dim Vendors As Infragistics.Win.UltraWinEditors.UltraComboEditor = MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(Purchase, "cmbVendors")
                              Vendors.SelectedIndex = Enumerable.Range(0, Vendors.Items.Count).First(Function(i) CType(Vendors.Items(i).DataValue, FinancialEntity).EntityID = Goods.Vendor.EntityID)
                              Handle(Purchase, "timLoadProducts_Tick")
+                             Dim Grid As UltraGrid = MainWindowTests.Find(Of UltraGrid)(Purchase, "gridPO")
+                             Grid.Focus()
                              For Each r As UltraGridRow In Rows(Purchase, "gridPO")
-                                 r.Cells("QtyPurchase").Value = 2
+                                 r.Cells("QtyPurchase").Activate()
+                                 Press(Grid, "5" & ChrW(Keys.Escape) & "k" & vbTab & "2" & vbTab)
                              Next
                              Handle(Purchase, "cmdSave_Click")
                          End Sub)
@@ -400,11 +404,12 @@ Public Class CommissaryCycleTests
     ''' <summary>
     ''' Keys typed into the grid's current cell as the message loop hands them on: each offered
     ''' first to the keys the controls process (Tab), else given to the focused editor (or the grid)
-    ''' as its key-down and character messages.
+    ''' as its key-down and character messages. With neither focused the keys are lost.
     ''' </summary>
     Friend Shared Sub Press(ByVal Grid As UltraGrid, ByVal Typed As String)
         For Each k As Char In Typed
             Dim Target As Control = If(Grid.IsCurrentCellInEditMode AndAlso Grid.EditingControl IsNot Nothing AndAlso Grid.EditingControl.Focused, Grid.EditingControl, Grid)
+            Assert.True(Target.Focused, "The grid has lost the keyboard before " & AscW(k))
             Dim Down As Message = Message.Create(Target.Handle, &H100, New IntPtr(AscW(k)), IntPtr.Zero)
             If Target.PreProcessControlMessage(Down) = PreProcessControlState.MessageProcessed Then Continue For
             For Each m As Message In {Down, Message.Create(Target.Handle, &H102, New IntPtr(AscW(k)), IntPtr.Zero)}

@@ -98,9 +98,10 @@ Public Class ProductOrderScreenTests
             Handled.Add(f)
             Row.Cells("Use").Value = True
             ' From the Use check box, Tab on past Out Of Stock, Code and Description through the site
-            ' price, left as it is, to the resident price, typed.
+            ' price, left as it is, to the resident price, typed; then on past the markup and the
+            ' Tax box, left as they are.
             Row.Cells("Use").Activate()
-            CommissaryCycleTests.Press(Grid, vbTab & vbTab & vbTab & vbTab & vbTab & "2.75" & vbTab)
+            CommissaryCycleTests.Press(Grid, vbTab & vbTab & vbTab & vbTab & vbTab & "2.75" & vbTab & vbTab & vbTab)
             Handle(f, "cmdSave_Click")
             Steps.Add("price")
         ElseIf f.GetType.Name = "MessageBoxForm" AndAlso CStr(f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)).StartsWith("Historical reports") Then
@@ -141,6 +142,10 @@ Public Class ProductOrderScreenTests
                              Handle(Products, "gridProducts_DoubleClick")
                          End Sub)
             Assert.Equal({"product", "price", "onsite item"}, Steps)
+            ' The price typed is untaxed, its web tax as a new price has it.
+            Dim Prices As New ProductPriceList
+            Prices.DBFind(ProductPriceList.DBFindEnum.ByPriceListID, Globals.GlobalSettings.CustomerSiteDetails.Find(Options.OnsiteCustomerID).PriceListID)
+            Assert.Equal({"False True"}, Prices.Cast(Of ProductPrice).Where(Function(p) p.ResidentPrice = 275).Select(Function(p) p.IsTaxable & " " & p.WebTaxable))
             ' Closing the Products screen reloads the site's products.
             Handle(Products, "CmdClose_Click")
             Window.OnDialog = Nothing
