@@ -198,9 +198,13 @@ Partial Public Class Form1
         CloseOptionsWait()
     End Sub
 
+    ''' <summary>
+    ''' Disposes the notice: the options' ShowDialog disabled it, and a disabled form (or one behind
+    ''' a modal dialog) is not closed by Close under Mono.
+    ''' </summary>
     Private Sub CloseOptionsWait()
         If _OptionsWaitForm IsNot Nothing Then
-            _OptionsWaitForm.Close()
+            _OptionsWaitForm.Dispose()
             _OptionsWaitForm = Nothing
         End If
     End Sub

@@ -1987,6 +1987,11 @@ Namespace Global.Infragistics.Win.UltraWinGrid
                 _lastElement = Nothing
             End If
         End Sub
+        ''' <summary>A click gives the grid the focus when it lacks it, as Infragistics does (Mono's view takes it only while its form holds the focus, so after a message box a list cell clicked took no keys).</summary>
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            If Not ContainsFocus Then Focus()
+            MyBase.OnMouseDown(e)
+        End Sub
         Protected Overrides Sub OnCellBeginEdit(e As DataGridViewCellCancelEventArgs)
             Dim c As New CancelEventArgs()
             RaiseEvent BeforeEnterEditMode(Me, c)

@@ -248,8 +248,9 @@ Public Class CommissaryCycleTests
             ' keyboard, each for the reason picked in its row by its first letter (the site has
             ' reasons, so one is required): a soap for one that credits inventory, then Tab on to
             ' the comb's row, the comb for one that does not, its reason cell first passed by with
-            ' no pick; the soap's reason entered again and left by Escape before one click on the
-            ' comb's reason. Posted, both are paid back; only the soap returns to stock.
+            ' no pick; the soap's reason entered again and left by Escape, then Save, whose box says
+            ' the comb needs a reason, before one click on the comb's reason. Posted, both are paid
+            ' back; only the soap returns to stock.
             Damaged = NewReason("DAMAGED", True)
             Missing = NewReason("MISSING", False)
             Window.Watch(Sub()
@@ -266,6 +267,7 @@ Public Class CommissaryCycleTests
                              Press(Grid, "1" & vbTab & "D" & vbTab & vbTab & vbTab & vbTab & vbTab & vbTab & "1" & vbTab & vbTab)
                              Click(Grid, LineOf(Goods.Products(0)).Cells("CreditReasonDisplay"))
                              Press(Grid, ChrW(Keys.Escape))
+                             Handle(Credit, "cmdSave_Click")
                              Click(Grid, LineOf(Goods.Products(1)).Cells("CreditReasonDisplay"))
                              Press(Grid, "M" & vbTab)
                              Handle(Credit, "cmdSave_Click")
@@ -273,7 +275,8 @@ Public Class CommissaryCycleTests
                          End Sub)
             Assert.Equal(2000L - 665 + 270 + 125, CLng(Buyers(0).GetPrimaryAccountBalance))
             Assert.Equal({Stocked(0) - 2, Stocked(1) - 1}, Goods.Products.Select(Function(p) Goods.OnHand(p)))
-            Assert.Equal(2, Shown.Count)
+            Assert.Equal(3, Shown.Count)
+            Assert.Contains(Shown, Function(m) m.Contains(" requires a reason be set."))
             CloseScreens(Window)
 
             ' Orders › Reports: each sale viewed with its residents' lines.
@@ -335,7 +338,7 @@ Public Class CommissaryCycleTests
                          End Sub)
             Assert.Equal(2000L, CLng(Buyers(1).GetPrimaryAccountBalance))
             Assert.Equal({Stocked(0) - 2, Stocked(1) - 1}, Goods.Products.Select(Function(p) Goods.OnHand(p)))
-            Assert.Equal(2, Shown.Count)
+            Assert.Equal(3, Shown.Count)
         Finally
             CloseScreens(Window)
             Window.Close()

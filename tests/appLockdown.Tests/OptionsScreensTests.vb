@@ -121,6 +121,8 @@ Public Class OptionsScreensTests
         Try
             Assert.True(WithDialog(Of frmUserOptions)(Sub() ClickTool(MainForm, "Options"), AddressOf AssertTabsFilled, "UserOptions"))
             Assert.True(WithDialog(Of frmAdminOptions)(Sub() ClickTool(MainForm, "DatabaseOptions"), AddressOf AssertTabsFilled, "AdminOptions"))
+            ' No wait notice is left over the main window once the dialogs are closed.
+            Assert.Empty(Application.OpenForms.OfType(Of frmWait))
         Finally
             CloseMainWindow(MainForm)
         End Try
