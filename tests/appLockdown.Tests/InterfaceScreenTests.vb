@@ -82,7 +82,7 @@ Public Class InterfaceScreenTests
         Dim Resident As FinancialEntity = OpenSite.OpenEntity("PRE" & Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper, FinancialEntity.EntityGroupEnum.Resident, 1500)
         Dim Soap As New Product
         Soap.ShortDescription = "PREORDER SOAP"
-        Soap.OrderCode = New Random().Next(8000, 8999)
+        Soap.OrderCode = CommissaryCycleTests.FreeCode(1)
         Soap.IsActive = True
         Soap.DBNew()
         ' The customer sites are read after the login (DBLoadAfterUser).

@@ -256,7 +256,7 @@ Public Class JobResultTests
     Public Sub SyvoniaInventoryImportAdjustsTheLevelsForTheOptionsSyvoniaFormat()
         Dim Soap As New Product
         Soap.ShortDescription = "SYVONIA SOAP"
-        Soap.OrderCode = New Random().Next(9000, 9999)
+        Soap.OrderCode = CommissaryCycleTests.FreeCode(1)
         Soap.IsActive = True
         Soap.DBNew()
         Globals.GlobalSettings.LoadCustomerSites()

@@ -40,7 +40,7 @@ Public Class OrderKioskTests
         ProductOrderScreenTests.SetUpCommissary()
         Globals.GlobalSettings.LoadInventoryLocations()
         Dim Prices As PriceList = Globals.GlobalSettings.OnsiteCustomer.GetPricelist
-        Dim Code As Integer = New Random().Next(1000, 4000)
+        Dim Code As Integer = CommissaryCycleTests.FreeCode(2)
         Dim Soap As Product = Stocked("SOAP", Code, Prices, 125), Comb As Product = Stocked("COMB", Code + 1, Prices, 60)
         Globals.GlobalSettings.LoadSiteProducts()
         Globals.GlobalSettings.LoadCustomerSites()

@@ -37,7 +37,7 @@ Public Class SalesTaxCommissionReportTests
     Private Shared Function SellSoap(ByVal Tag As String, ByVal Prices As PriceList) As FinancialEntity
         Dim Locations As New FinancialEntityList
         Locations.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory)
-        Dim Soap As New Product With {.ShortDescription = "SOAP " & Tag, .OrderCode = 6000 + New Random().Next(999), .IsActive = True}
+        Dim Soap As New Product With {.ShortDescription = "SOAP " & Tag, .OrderCode = CommissaryCycleTests.FreeCode(1), .IsActive = True}
         Soap.DBNew()
         Dim Price As New ProductPrice With {.PriceListID = Prices.PriceListID, .ProductID = Soap.ProductID, .ResidentPrice = 250, .SitePrice = 250, .TaxRate = 8000, .IsTaxable = True, .IsActive = True}
         Price.DBNew()

@@ -73,7 +73,7 @@ Public Class TestingMenuTests
             Dim Fund As FinancialEntity = OpenSite.OpenEntity("TSTFUND", FinancialEntity.EntityGroupEnum.SiteFund, 0)
             Dim Soap As New Product
             Soap.ShortDescription = "TEST SOAP"
-            Soap.OrderCode = New Random().Next(8000, 8999)
+            Soap.OrderCode = CommissaryCycleTests.FreeCode(1)
             Soap.IsActive = True
             Soap.DBNew()
             Globals.GlobalSettings.LoadSiteProducts()
