@@ -238,6 +238,12 @@ Public Class InvoiceDetail
         End Set
     End Property
 
+    Public ReadOnly Property DisplayResidentPrice As String
+        Get
+            Return MoneyFormat(ResidentPrice)
+        End Get
+    End Property
+
     Public Property SaleEntityID() As Integer
         Get
             Return If(IsDBNull(_row("SaleEntityID")), 0, _row.SaleEntityID)

@@ -309,7 +309,7 @@ Namespace Global.Infragistics.Win.UltraWinEditors
                 Return BackColor
             End Get
             Set(value As Color)
-                BackColor = value
+                If Appearance.BackColor.IsEmpty Then BackColor = value ' an appearance's back colour paints over the control's
             End Set
         End Property
         Public Property UseFlatMode As DefaultableBoolean
@@ -385,7 +385,7 @@ Namespace Global.Infragistics.Win.UltraWinEditors
                 Return BackColor
             End Get
             Set(value As Color)
-                BackColor = value
+                If Appearance.BackColor.IsEmpty Then BackColor = value ' an appearance's back colour paints over the control's
             End Set
         End Property
         Public Shadows Property BorderStyle As UIElementBorderStyle

@@ -859,6 +859,7 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             ElseIf Header.VisiblePosition >= 0 AndAlso grid IsNot Nothing AndAlso grid.Columns.Count > 0 Then
                 v.DisplayIndex = Math.Min(Header.VisiblePosition, grid.Columns.Count - 1)
             End If
+            grid?.FitHeaderHeight()
         End Sub
     End Class
 #End Region
@@ -1575,6 +1576,14 @@ Namespace Global.Infragistics.Win.UltraWinGrid
             End Try
             col.Apply()
         End Sub
+
+        ''' <summary>The header row is as tall as the caption with the most lines (in the header's font), as Infragistics draws it; the view's own height holds one line.</summary>
+        Friend Sub FitHeaderHeight()
+            Dim lines As Integer = MyBase.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).Select(Function(c) If(c.HeaderText, "").Split({vbCrLf, vbLf}, StringSplitOptions.None).Length).DefaultIfEmpty(1).Max()
+            Dim f As Font = If(ColumnHeadersDefaultCellStyle.Font, Font)
+            ColumnHeadersHeight = If(lines > 1, lines * f.Height + 10, OneLineHeaderHeight)
+        End Sub
+        Private Const OneLineHeaderHeight As Integer = 23
 
         ''' <summary>A band with groups shows its groups' columns group by group, each column at its place in its group.</summary>
         Friend Sub OrderGroupColumns(band As UltraGridBand)

@@ -108,7 +108,7 @@ Namespace Global.Infragistics.Win.Misc
                 Return BackColor
             End Get
             Set(value As Color)
-                BackColor = value
+                If Appearance.BackColor.IsEmpty Then BackColor = value ' an appearance's back colour paints over the control's
             End Set
         End Property
 
@@ -186,7 +186,7 @@ Namespace Global.Infragistics.Win.Misc
                 Return BackColor
             End Get
             Set(value As Color)
-                BackColor = value
+                If Appearance.BackColor.IsEmpty Then BackColor = value ' an appearance's back colour paints over the control's
             End Set
         End Property
 

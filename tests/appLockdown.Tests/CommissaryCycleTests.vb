@@ -244,8 +244,8 @@ Public Class CommissaryCycleTests
             Assert.Equal({Stocked(0) - 3, Stocked(1) - 1}, Goods.Products.Select(Function(p) Goods.OnHand(p)))
             CloseScreens(Window)
 
-            ' Orders › Credit Orders: the first resident's two lines credited on one screen with the
-            ' keyboard, each for the reason picked in its row by its first letter (the site has
+            ' Orders › Credit Orders: the first resident's two lines, each showing its price,
+            ' credited on one screen with the keyboard, each for the reason picked in its row by its first letter (the site has
             ' reasons, so one is required): a soap for one that credits inventory, then Tab on to
             ' the comb's row, the comb for one that does not, its reason cell first passed by with
             ' no pick; the soap's reason entered again and left by Escape, then Save, whose box says
@@ -261,6 +261,7 @@ Public Class CommissaryCycleTests
                              Dim Grid As UltraGrid = MainWindowTests.Find(Of UltraGrid)(Credit, "gridTransactions")
                              Dim LineOf = Function(p As Product) Rows(Credit, "gridTransactions").Single(Function(r) CInt(r.Cells("ProductID").Value) = p.ProductID)
                              Handle(Credit, "lblShowCreditReasons_Click")
+                             Assert.Equal({modMisc.MoneyFormat(250), modMisc.MoneyFormat(125)}, Goods.Products.Select(Function(p) LineOf(p).Cells("DisplayResidentPrice").Text))
                              Grid.Focus()
                              LineOf(Goods.Products(0)).Cells("QtyPendingCredit").Activate()
                              ' Credit, Reason; then Item, Description, Price, Qty, Prior, Credit and Reason of the next row.
