@@ -244,13 +244,13 @@ Public Class CommissaryCycleTests
             Assert.Equal({Stocked(0) - 3, Stocked(1) - 1}, Goods.Products.Select(Function(p) Goods.OnHand(p)))
             CloseScreens(Window)
 
-            ' Orders › Credit Orders: the first resident's two lines, each showing its price,
-            ' credited on one screen with the keyboard, each for the reason picked in its row by its first letter (the site has
-            ' reasons, so one is required): a soap for one that credits inventory, then Tab on to
-            ' the comb's row, the comb for one that does not, its reason cell first passed by with
-            ' no pick; the soap's reason entered again and left by Escape, then Save, whose box says
-            ' the comb needs a reason, before one click on the comb's reason. Posted, both are paid
-            ' back; only the soap returns to stock.
+            ' Orders › Credit Orders: the first resident's two lines, each showing its price, credited
+            ' on one screen with the keyboard, each for the reason picked in its row by its first
+            ' letter (the site has reasons, so one is required): a soap for one that credits
+            ' inventory, then Tab on to the comb's row, the comb for one that does not, its reason
+            ' cell first passed by with no pick; the soap's reason entered again and left by Escape,
+            ' then Save, whose box says the comb needs a reason, before one click on the comb's
+            ' reason. Posted, both are paid back; only the soap returns to stock.
             Damaged = NewReason("DAMAGED", True)
             Missing = NewReason("MISSING", False)
             Window.Watch(Sub()
