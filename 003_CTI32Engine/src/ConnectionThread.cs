@@ -23,6 +23,7 @@ namespace CTI32Engine
       ns = new NetworkStream(client);
 
       bool droppedOut = false;
+      bool loggedIn = false;
 
       while (true)
       {
@@ -84,6 +85,7 @@ namespace CTI32Engine
                 break;
               }
 
+              loggedIn = true;
               log.ConfirmLogin(handle);
 
               DateTime old = new DateTime(2000,1,1);
@@ -119,6 +121,12 @@ namespace CTI32Engine
             // ********************
             if (ms.cService[handle] == "T")
             {
+              if (!loggedIn && !CredentialsValid(xmldoc))
+              {
+                log.Write("Invalid Login or Password");
+                continue;
+              }
+
               string portStr = GetValue(xmldoc, "Port");
               string phoneNumber = GetValue(xmldoc, "PhoneNumber");
 
@@ -140,6 +148,12 @@ namespace CTI32Engine
             // ******************
             if (ms.cService[handle] == "L")
             {
+              if (!loggedIn && !CredentialsValid(xmldoc))
+              {
+                log.Write("Invalid Login or Password");
+                continue;
+              }
+
               string portStr = GetValue(xmldoc, "Port");
               string phoneNumber = GetValue(xmldoc, "PhoneNumber");
 
@@ -161,6 +175,12 @@ namespace CTI32Engine
             // ******************
             if (ms.cService[handle] == "C")
             {
+              if (!loggedIn && !CredentialsValid(xmldoc))
+              {
+                log.Write("Invalid Login or Password");
+                continue;
+              }
+
               for (int i = 0; i < Engine.gCfg.numPorts; i++)
               {
                 if (Engine.gCfg.channelData != null)
@@ -179,6 +199,12 @@ namespace CTI32Engine
             // ********************
             if (ms.cService[handle] == "U")
             {
+              if (!loggedIn && !CredentialsValid(xmldoc))
+              {
+                log.Write("Invalid Login or Password");
+                continue;
+              }
+
               UserQueueData userData = new UserQueueData();
 
               userData.enterTime = DateTime.Now;
@@ -278,6 +304,11 @@ namespace CTI32Engine
         this.log.Write("Could not find XML tag: {0}", name);
       }
       return null;
+    }
+
+    private bool CredentialsValid(XmlDocument xd)
+    {
+      return (GetValue(xd, "Login") == log.serverLogin) && (GetValue(xd, "Password") == log.serverPassword);
     }
   }
 }
