@@ -53,7 +53,7 @@ namespace CTI32Engine
       catch (Exception ex)
       {
         // If LoadConfiguration failed before the log was created, log is still null here.
-        log.Write("Exception: {0}", ex.ToString());
+        if (log != null) log.Write("Exception: {0}", ex.ToString());
         exception = ex.ToString();
         throw new Exception(ex.ToString());
       }
@@ -822,14 +822,13 @@ namespace CTI32Engine
             found = true;
           }
         }
+        if (found) cfg.channelData[port].busy = true;
       }
       if (!found)
       {
         log.Write("All outbound lines are busy");
         return -1;
       }
-      // This runs after the lock has been released.
-      cfg.channelData[port].busy = true;
       return port;
     }
     /// <summary>
@@ -1069,6 +1068,7 @@ namespace CTI32Engine
         // This array has one more slot than there are fax ports, so the count can never overflow
         // it. Only the first disableFaxPortCount entries are valid, and each holds a 1-based fax
         // port number.
+        disableFaxPortCount = 0;
         disableFaxPort = new int[cfg.numFaxPorts + 1];
         for (int i = 1; i <= cfg.numFaxPorts; i++)
         {
@@ -1242,7 +1242,7 @@ namespace CTI32Engine
       }
       catch (Exception ex)
       {
-        log.Write("Exception: {0}", ex.ToString());
+        if (log != null) log.Write("Exception: {0}", ex.ToString());
         // The original exception is written to the log first. The caller only gets a generic
         // message. Configuration errors thrown before the log is created cannot be logged here.
         throw new Exception("Error loading configuration file");

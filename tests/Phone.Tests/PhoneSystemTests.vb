@@ -117,6 +117,26 @@ Public Class PhoneSystemTests
     End Sub
 
     <Fact>
+    Public Sub EngineStartedAgainKeepsItsDisabledFaxPorts()
+        Dim xml As String = WriteConfig(
+            "<Boards><ID>1</ID><Name>dxxxB1</Name><LineType>ANALOG</LineType><NumPorts>1</NumPorts>" &
+            "<Ports><ID>1</ID><TwoWay>IN</TwoWay><DefaultDID>0</DefaultDID><Name>dxxxB1C1</Name><T1Name></T1Name><Mask></Mask></Ports>" &
+            "</Boards>", "Wave8", "")
+        IO.File.WriteAllText(xml, IO.File.ReadAllText(xml).Replace("</Default>",
+            "<NumFaxPorts>2</NumFaxPorts><DisableFaxPort1>true</DisableFaxPort1><DisableFaxPort2>true</DisableFaxPort2></Default>"))
+        Dim eng As New Engine
+        For start As Integer = 1 To 2
+            eng.Start(xml)
+            Try
+                Assert.True(WaitForText(Path.Combine(_Dir, "engine.log"), "Fax Resources started", start))
+                Assert.True(Engine.gCfg.faxPorts(1).disabled AndAlso Engine.gCfg.faxPorts(2).disabled)
+            Finally
+                eng.Stop()
+            End Try
+        Next
+    End Sub
+
+    <Fact>
     Public Sub LineWithNoCallerRaisesHangupUnlessTurnedOff()
         Dim buffer As String = "old"
         Assert.Throws(Of HangupException)(Function() cti.GetDigits(250, 4, 10, 10, "#", buffer, 0))
