@@ -13,6 +13,7 @@ namespace CTI32Engine
 		public Log log;
 
 		public int shutdown = 0;
+		private bool callPending = false;
 
 		public void CallLogic()
 		{
@@ -45,6 +46,7 @@ namespace CTI32Engine
 			bool isSwitchMask	= false;
 			bool isIntellectualMask = false;
 			string tag = "";
+			string digitMask = "";
 			if (lineData.lineType == 1) 
 			{
 				if (lineData.mask == "CUSTOM") {
@@ -66,6 +68,7 @@ namespace CTI32Engine
 						}
 						else {
 							digitCountMask++;
+							digitMask += lineData.mask[i].ToString();
 						}
 					}
 					// The tag sets the wink behaviour. "SW" drops the second wink, "IS" drops both
@@ -139,11 +142,13 @@ namespace CTI32Engine
 					lineData.callerIDName = "";
 
 					lock (lineData.syncVar) {
-						lineData.busy = false;
+						lineData.busy = callPending;
 						// busy is cleared inside the same lock as the wait, so no pulse can slip
-						// in between. NewCall sets busy back to true, and if it finds busy already
-						// true it logs glare.
-						Monitor.Wait(lineData.syncVar);
+						// in between; a call that NewCall flagged before this lock keeps it set
+						// and is taken without waiting. NewCall sets busy back to true, and if it
+						// finds busy already true it logs glare.
+						if (!callPending) Monitor.Wait(lineData.syncVar);
+						callPending = false;
 					}
 					log.WritePort( lineData.port, "Received Event" );
 					// If the wake-up came from a shutdown request, going back to the loop top
@@ -216,15 +221,15 @@ namespace CTI32Engine
 								int iDNIScnt = 0;
 								int maskCnt = buf.Length; 
 
-								// Each collected digit is routed to DNIS or ANI by the mask
-								// character at the same position. Digits beyond buf's length are
-								// never read.
+								// Each collected digit is routed to DNIS or ANI by the mask's
+								// digit character (the tag left out) at the same position. Digits
+								// beyond buf's length are never read.
 								for (int j=0; j < maskCnt; j++) {
-									if (lineData.mask[j] == 'D') {
+									if (digitMask[j] == 'D') {
 										DNIS = DNIS + buf[j];
 										iDNIScnt++;
 									}
-									if (lineData.mask[j] == 'A') {
+									if (digitMask[j] == 'A') {
 										ANI = ANI + buf[j];
 										iANIcnt++;
 									}
@@ -534,6 +539,7 @@ namespace CTI32Engine
 			//send line thread signal to start the call going
 			lock(lineData.syncVar)
 			{
+				callPending = true;
 				Monitor.Pulse(lineData.syncVar);	//Monitor.Pulse is equal to object.notify()
 			}
 			return true;

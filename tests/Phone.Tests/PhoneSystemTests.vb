@@ -117,6 +117,26 @@ Public Class PhoneSystemTests
     End Sub
 
     <Fact>
+    Public Sub T1CallsDigitsGoToDnisAndAniByTheMaskWithoutItsTag()
+        Dim script As String = Path.Combine(_Dir, "calls.txt")
+        IO.File.WriteAllText(script, "5551234" & vbLf)
+        Environment.SetEnvironmentVariable("CTI32_SCRIPT", script)
+        Dim xml As String = WriteConfig(
+            "<Boards><ID>1</ID><Name>dtiB1</Name><LineType>T1</LineType><NumPorts>1</NumPorts>" &
+            "<Ports><ID>1</ID><TwoWay>IN</TwoWay><DefaultDID>0</DefaultDID><Name>dxxxB1C1</Name><T1Name>dtiB1T1</T1Name><Mask>&lt;SW&gt;DDDAAAA</Mask></Ports>" &
+            "</Boards>", "Wave8", "")
+        Dim eng As New Engine
+        eng.Start(xml)
+        Try
+            Assert.True(WaitForText(Path.Combine(_Dir, "engine.log"), "Call Ended", 1))
+            Assert.Contains("DNIS: 555 ANI: 1234 ", IO.File.ReadAllText(Path.Combine(_Dir, "engine.log")))
+        Finally
+            eng.Stop()
+            Environment.SetEnvironmentVariable("CTI32_SCRIPT", Nothing)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub EngineStartedAgainKeepsItsDisabledFaxPorts()
         Dim xml As String = WriteConfig(
             "<Boards><ID>1</ID><Name>dxxxB1</Name><LineType>ANALOG</LineType><NumPorts>1</NumPorts>" &
