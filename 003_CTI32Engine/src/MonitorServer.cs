@@ -61,6 +61,12 @@ namespace CTI32Engine
               }
             }
 
+            if (i == this.maxConnections)
+            {
+              this.newSocket.Close();
+              continue;
+            }
+
             this.ct[i] = new ConnectionThread();
             this.ct[i].client = this.newSocket;
             this.ct[i].log = this.log;
@@ -77,7 +83,8 @@ namespace CTI32Engine
         {
           if (!this.shutdown)
             this.log.Write("MonitorServer: {0}", ex.ToString());
-          break;
+          else
+            break;
         }
       } while (!this.shutdown);
 
