@@ -116,8 +116,8 @@ namespace ScanToolsPlusLink
             try
             {
                 // The list exists only between the first add of any event and the removal of the
-                // last handler, and this read relies on it being there.
-                int count = m_aEventSinkHelpers.Count;
+                // last handler; when it is absent, count is zero and nothing is removed.
+                int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 // If no helper matches, the loop ends without changing anything and the call
                 // returns quietly.
                 for (int i = 0; i < count; i++)
@@ -193,7 +193,7 @@ namespace ScanToolsPlusLink
             Monitor.Enter(this);
             try
             {
-                int count = m_aEventSinkHelpers.Count;
+                int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     _IScanningManagerEvents_SinkHelper pSinkHelper = 
@@ -249,7 +249,7 @@ namespace ScanToolsPlusLink
             Monitor.Enter(this);
             try
             {
-                int count = m_aEventSinkHelpers.Count;
+                int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     _IScanningManagerEvents_SinkHelper pSinkHelper = 
@@ -303,7 +303,7 @@ namespace ScanToolsPlusLink
             Monitor.Enter(this);
             try
             {
-                int count = m_aEventSinkHelpers.Count;
+                int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     _IScanningManagerEvents_SinkHelper pSinkHelper = 
@@ -359,7 +359,7 @@ namespace ScanToolsPlusLink
             Monitor.Enter(this);
             try
             {
-                int count = m_aEventSinkHelpers.Count;
+                int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     _IScanningManagerEvents_SinkHelper pSinkHelper = 
@@ -413,7 +413,7 @@ namespace ScanToolsPlusLink
             Monitor.Enter(this);
             try
             {
-                int count = m_aEventSinkHelpers.Count;
+                int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     _IScanningManagerEvents_SinkHelper pSinkHelper = 
@@ -467,7 +467,7 @@ namespace ScanToolsPlusLink
             Monitor.Enter(this);
             try
             {
-                int count = m_aEventSinkHelpers.Count;
+                int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     _IScanningManagerEvents_SinkHelper pSinkHelper = 
@@ -521,7 +521,7 @@ namespace ScanToolsPlusLink
             Monitor.Enter(this);
             try
             {
-                int count = m_aEventSinkHelpers.Count;
+                int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     _IScanningManagerEvents_SinkHelper pSinkHelper = 
@@ -575,7 +575,7 @@ namespace ScanToolsPlusLink
             Monitor.Enter(this);
             try
             {
-                int count = m_aEventSinkHelpers.Count;
+                int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     _IScanningManagerEvents_SinkHelper pSinkHelper = 
@@ -629,7 +629,7 @@ namespace ScanToolsPlusLink
             Monitor.Enter(this);
             try
             {
-                int count = m_aEventSinkHelpers.Count;
+                int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     _IScanningManagerEvents_SinkHelper pSinkHelper = 
@@ -683,7 +683,7 @@ namespace ScanToolsPlusLink
             Monitor.Enter(this);
             try
             {
-                int count = m_aEventSinkHelpers.Count;
+                int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     _IScanningManagerEvents_SinkHelper pSinkHelper = 
@@ -737,7 +737,7 @@ namespace ScanToolsPlusLink
             Monitor.Enter(this);
             try
             {
-                int count = m_aEventSinkHelpers.Count;
+                int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     _IScanningManagerEvents_SinkHelper pSinkHelper = 
@@ -791,7 +791,7 @@ namespace ScanToolsPlusLink
             Monitor.Enter(this);
             try
             {
-                int count = m_aEventSinkHelpers.Count;
+                int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     _IScanningManagerEvents_SinkHelper pSinkHelper = 
@@ -845,7 +845,7 @@ namespace ScanToolsPlusLink
             Monitor.Enter(this);
             try
             {
-                int count = m_aEventSinkHelpers.Count;
+                int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     _IScanningManagerEvents_SinkHelper pSinkHelper = 
@@ -902,7 +902,7 @@ namespace ScanToolsPlusLink
             Monitor.Enter(this);
             try
             {
-                int count = m_aEventSinkHelpers.Count;
+                int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     _IScanningManagerEvents_SinkHelper pSinkHelper = 
@@ -956,7 +956,7 @@ namespace ScanToolsPlusLink
             Monitor.Enter(this);
             try
             {
-                int count = m_aEventSinkHelpers.Count;
+                int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     _IScanningManagerEvents_SinkHelper pSinkHelper = 
@@ -1010,7 +1010,7 @@ namespace ScanToolsPlusLink
             Monitor.Enter(this);
             try
             {
-                int count = m_aEventSinkHelpers.Count;
+                int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     _IScanningManagerEvents_SinkHelper pSinkHelper = 
@@ -1064,7 +1064,7 @@ namespace ScanToolsPlusLink
             Monitor.Enter(this);
             try
             {
-                int count = m_aEventSinkHelpers.Count;
+                int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     _IScanningManagerEvents_SinkHelper pSinkHelper = 
@@ -1118,7 +1118,7 @@ namespace ScanToolsPlusLink
             Monitor.Enter(this);
             try
             {
-                int count = m_aEventSinkHelpers.Count;
+                int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     _IScanningManagerEvents_SinkHelper pSinkHelper = 
@@ -1172,7 +1172,7 @@ namespace ScanToolsPlusLink
             Monitor.Enter(this);
             try
             {
-                int count = m_aEventSinkHelpers.Count;
+                int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     _IScanningManagerEvents_SinkHelper pSinkHelper = 
@@ -1226,7 +1226,7 @@ namespace ScanToolsPlusLink
             Monitor.Enter(this);
             try
             {
-                int count = m_aEventSinkHelpers.Count;
+                int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     _IScanningManagerEvents_SinkHelper pSinkHelper = 
