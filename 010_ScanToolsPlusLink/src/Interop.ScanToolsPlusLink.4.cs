@@ -136,11 +136,22 @@ namespace ScanToolsPlusLink {
         }
         
         /// <summary>
-        /// Finalize is run directly here. SuppressFinalize then keeps the garbage collector from
-        /// running it a second time.
+        /// Every attached sink is unadvised and the connection point released here. SuppressFinalize
+        /// then keeps the garbage collector from running the finalizer afterwards.
         /// </summary>
         public void Dispose() {
-            this.Finalize();
+            lock (this) {
+                if ((this.m_ConnectionPoint != null)) {
+                    int count = this.m_aEventSinkHelpers.Count;
+                    for (int index = 0; (index < count); index = (index + 1)) {
+                        _IServerEvents_SinkHelper sinkHelper = ((_IServerEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
+                        this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
+                    }
+                    Marshal.ReleaseComObject(this.m_ConnectionPoint);
+                    this.m_ConnectionPoint = null;
+                    this.m_aEventSinkHelpers = null;
+                }
+            }
             System.GC.SuppressFinalize(this);
         }
     }
