@@ -92,6 +92,8 @@ namespace Infragistics.UltraChart.Design
 		public void ShowDialog(System.ComponentModel.IComponent component)
 		{
 			this._Component = component;
+			if (component != null)
+				this.Component = component;
 			this.ShowDialog();
 		}
 
@@ -390,7 +392,7 @@ namespace Infragistics.UltraChart.Design
 		private void Form1_Load(object sender, System.EventArgs e)
 		{
 			// Reassigning through the property pushes the component and its site into the pane.
-			// ShowDialog(component) only stores the field. The guard keeps the setter from
+			// ShowDialog(component) also does this on every showing. The guard keeps the setter from
 			// dereferencing null.
 			if (this._Component != null)
 				this.Component = this._Component;
