@@ -32,6 +32,7 @@ Public Class BookingKiosk
     Private Shared _RecoverLock As New Object
     Private Shared _DepositLock As New Object
     Private _LastDepositAmount As DepositAmountEnum = DepositAmountEnum.none
+    Private _PendingItems As New HashSet(Of Guid)
     Private _CashDrawerID As Integer
     ''' <summary>
     ''' Ticks every 30000 ms. Six misses in a row at this interval make the 3 minutes named in the
@@ -131,6 +132,7 @@ Public Class BookingKiosk
                     Next
                 End If
                 If _LockdownBookingMonitorService IsNot Nothing Then
+                    _LockdownBookingMonitorService.Refresh()
                     If _LockdownBookingMonitorService.Status = ServiceProcess.ServiceControllerStatus.Stopped Then
                         _LockdownBookingMonitorService.Start()
                     End If
@@ -281,11 +283,17 @@ Public Class BookingKiosk
 
     Private Sub Stacked(ByVal item As DepositAmountEnum, ByVal ID As Guid, ByVal tmpEntityID As String)
         Try
+            SyncLock _PendingItems
+                If Not _PendingItems.Add(ID) Then Return
+            End SyncLock
             Dim _Del As New NewDeposit(AddressOf StartDeposit)
             ' Runs StartDeposit on a thread-pool thread so the acceptor event returns at once.
             ' EndDeposit must call EndInvoke to observe its exceptions.
             _Del.BeginInvoke(item, ID, tmpEntityID, AddressOf EndDeposit, _Del)
         Catch ex As Exception
+            SyncLock _PendingItems
+                _PendingItems.Remove(ID)
+            End SyncLock
             GlobalSettings.Log.AddEntry(BookingLog.LogSource.BookingKiosk, "Error: " & ex.Message & " ; " & ex.ToString)
         End Try
     End Sub
@@ -363,6 +371,9 @@ Public Class BookingKiosk
           
             ' Set even when the save failed.
             _LastDepositAmount = Deposit
+            SyncLock _PendingItems
+                _PendingItems.Remove(ItemGuid)
+            End SyncLock
         End SyncLock
     End Sub
 
@@ -531,8 +542,12 @@ Public Class BookingKiosk
             GlobalSettings.Log.AddEntry(BookingLog.LogSource.BookingKiosk, "timTest status: " & timTest.Enabled)
         Catch ex As Exception
             Me.Systemlog(ex.ToString, EventLogEntryType.Error)
-            GlobalSettings.Log.AddEntry(BookingLog.LogSource.BookingKiosk, ex.ToString)
+            If GlobalSettings.Log IsNot Nothing Then GlobalSettings.Log.AddEntry(BookingLog.LogSource.BookingKiosk, ex.ToString)
             ' A failure at any step undoes the database and retries after 1000 ms, indefinitely.
+            If _CommunicationServ IsNot Nothing Then
+                _CommunicationServ.Abort()
+                _CommunicationServ = Nothing
+            End If
             GlobalSettings.UnInitializeDatabase()
 
             'do not stop service, keep trying to restart
@@ -550,6 +565,7 @@ Public Class BookingKiosk
     Public Function RecoverPendingCashLoad() As Integer
         Dim ItemCount As Integer = 0
 
+        SyncLock _DepositLock
         Dim Files() As IO.FileInfo = GlobalSettings.Journal.GetFiles
         If Not Files Is Nothing Then
             For Each _File As IO.FileInfo In Files
@@ -564,6 +580,7 @@ Public Class BookingKiosk
                 End If
             Next
         End If
+        End SyncLock
 
         Return ItemCount
     End Function
