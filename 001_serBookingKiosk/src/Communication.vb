@@ -76,7 +76,7 @@ Public Class Communication
         ' FirstOrDefault gives Nothing when no service has this name, and then only the exit
         ' runs.
         Dim mon As ServiceProcess.ServiceController = (From S As ServiceProcess.ServiceController In ServiceProcess.ServiceController.GetServices Where S.ServiceName = "LockdownBookingMonitor").FirstOrDefault
-        If mon IsNot Nothing Then
+        If mon IsNot Nothing AndAlso mon.Status <> ServiceProcess.ServiceControllerStatus.Stopped Then
             ' Stop only requests the stop and does not wait for the monitor to finish.
             mon.Stop()
         End If
