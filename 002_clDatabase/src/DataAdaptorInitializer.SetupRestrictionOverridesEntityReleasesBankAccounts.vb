@@ -170,7 +170,7 @@ Partial Public Class DataAdaptorInitializer
         '
         Me.SqlUpdateCommand75.CommandText = "UPDATE EntityReleases SET EntityID = @EntityID, ReleaseStep = @ReleaseStep, LastU" & _
             "pdated = @LastUpdated WHERE (EntityReleaseID = @Original_EntityReleaseID) AND (E" & _
-            "ntityID = @Original_EntityID) AND (ReleaseStep = @Original_ReleaseStep); SELECT " & _
+            "ntityID = @Original_EntityID) AND (EntityReleaseVersion = @Original_EntityReleaseVersion) AND (ReleaseStep = @Original_ReleaseStep); SELECT " & _
             "EntityReleaseID, EntityID, ReleaseStep, LastUpdated, EntityReleaseVersion FROM E" & _
             "ntityReleases WHERE (EntityReleaseID = @EntityReleaseID)"
         Me.SqlUpdateCommand75.Parameters.Add(New System.Data.SqlClient.SqlParameter("@EntityID", System.Data.SqlDbType.Int, 4, "EntityID"))
