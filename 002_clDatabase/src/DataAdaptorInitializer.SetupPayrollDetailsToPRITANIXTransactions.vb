@@ -395,7 +395,8 @@ Partial Public Class DataAdaptorInitializer
         "LUES (@TransactionID, @DebitAccount, @CreditAccount, @TransactionType, @WriteAm" & _
         "ount, @CashDrawerID, @PrimaryEntityID, @SecEntityID, @DatePosted); SELECT Transa" & _
         "ctionID, DebitAccount, CreditAccount, TransactionType, WriteAmount, CashDrawerID" & _
-        ", PrimaryEntityID, SecEntityID, DatePosted FROM PRITANIXTransactions"
+        ", PrimaryEntityID, SecEntityID, DatePosted FROM PRITANIXTransactions WHERE (Tran" & _
+        "sactionID = @TransactionID)"
         Me.SqlInsertCommand58.Parameters.Add(New System.Data.SqlClient.SqlParameter("@TransactionID", System.Data.SqlDbType.Int, 4, "TransactionID"))
         Me.SqlInsertCommand58.Parameters.Add(New System.Data.SqlClient.SqlParameter("@DebitAccount", System.Data.SqlDbType.VarChar, 50, "DebitAccount"))
         Me.SqlInsertCommand58.Parameters.Add(New System.Data.SqlClient.SqlParameter("@CreditAccount", System.Data.SqlDbType.VarChar, 50, "CreditAccount"))
