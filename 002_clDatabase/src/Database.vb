@@ -159,7 +159,7 @@ Public Class Database
             If TransactionInProgress Then
                 JoinTransactions += 1
             Else
-                BeginTransaction()
+                BeginTransaction(IsolationLevel)
                 ' BeginTransaction leaves the flag unset. Without this line the next join would
                 ' call BeginTransaction again instead of counting.
                 PrivateTransactionInProgress = True
@@ -289,6 +289,7 @@ Public Class Database
         SyncLock _ThreadLock
             JoinConnection()
             CloseConnection()
+            TestConnection = True
         End SyncLock
     End Function
 
@@ -342,6 +343,10 @@ Public Class Database
             If _DataAdapterCache.Contains(sKey) Then
                 Return _DataAdapterCache(sKey)
             Else
+                If _Connection Is Nothing Then
+                    JoinConnection()
+                    CloseConnection()
+                End If
                 Select Case _Provider
                     Case Is = clDatabase.DataProviderType.ODBC
                         GetAdapter = New Odbc.OdbcDataAdapter(SelectCommand, DirectCast(_Connection, Odbc.OdbcConnection))
@@ -540,9 +545,12 @@ Public Class Database
             If _UnitTesting Or JoinTransaction Then
                 cm.Transaction = _DBTransaction
             End If
-            SQLNonQuery = cm.ExecuteNonQuery()
-            ' Releases the connection use taken by GetCommand.
-            CloseConnection()
+            Try
+                SQLNonQuery = cm.ExecuteNonQuery()
+            Finally
+                ' Releases the connection use taken by GetCommand.
+                CloseConnection()
+            End Try
         End SyncLock
     End Function
 
@@ -560,8 +568,11 @@ Public Class Database
             If _UnitTesting Then
                 cm.Transaction = _DBTransaction
             End If
-            SQLNonQueryNoTimeout = cm.ExecuteNonQuery()
-            CloseConnection()
+            Try
+                SQLNonQueryNoTimeout = cm.ExecuteNonQuery()
+            Finally
+                CloseConnection()
+            End Try
         End SyncLock
     End Function
 
@@ -581,8 +592,11 @@ Public Class Database
             If _UnitTesting Or JoinTransaction Then
                 cm.Transaction = _DBTransaction
             End If
-            SQLNonQueryNoTimeout = cm.ExecuteNonQuery()
-            CloseConnection()
+            Try
+                SQLNonQueryNoTimeout = cm.ExecuteNonQuery()
+            Finally
+                CloseConnection()
+            End Try
         End SyncLock
     End Function
 
@@ -611,8 +625,11 @@ Public Class Database
                 Next
             End If
             If _UnitTesting OrElse ForceTransaction Then cm.Transaction = _DBTransaction
-            SQLScalar = cm.ExecuteScalar()
-            CloseConnection()
+            Try
+                SQLScalar = cm.ExecuteScalar()
+            Finally
+                CloseConnection()
+            End Try
         End SyncLock
     End Function
 
@@ -738,7 +755,7 @@ Public Class Database
                 ' joined with commas.
                 If grp.ParentID = Group.ID And grp.ID <> Group.ID Then
                     Dim bsubWhereAdded As Boolean = False
-                    sGroupStr = SearchGroupString(cmdFind, grp, bsubWhereAdded, bOrderAdded, bStr, sOrderSQL)
+                    sGroupStr = SearchGroupString(cmdFind, grp, bsubWhereAdded, bOrderAdded, sFromSQL, sOrderSQL)
                     If sGroupStr.Length > 0 Then
                         If SubgroupStr.Length > 0 Then
                             If Group.Logical = SearchParameterGroup.LogicalOperationEnum.AndOperation Then
@@ -934,6 +951,7 @@ Public Class Database
         Dim bGroupFound As Boolean
 
         Dim valResult As Object
+        Dim bOpenedHere As Boolean
 
         SyncLock _ThreadLock
 
@@ -977,10 +995,11 @@ Public Class Database
                 cmdFind.Transaction = da.SelectCommand.Transaction
                 cmdFind.CommandTimeout = _Timeout 'Timeout in seconds
 
-                ' The Finally closes this connection whenever it is still open afterwards.
+                ' The Finally closes this connection only when it was opened here.
                 If cmdFind.Connection.State = ConnectionState.Closed Then
                     'need to open the connection for find
                     cmdFind.Connection.Open()
+                    bOpenedHere = True
                 End If
 
                 'And finally execute the scalar
@@ -993,7 +1012,7 @@ Public Class Database
 
             Finally
                 'close connection for find
-                If cmdFind IsNot Nothing AndAlso cmdFind.Connection IsNot Nothing AndAlso cmdFind.Connection.State <> ConnectionState.Closed Then
+                If cmdFind IsNot Nothing AndAlso cmdFind.Connection IsNot Nothing AndAlso cmdFind.Connection.State <> ConnectionState.Closed AndAlso bOpenedHere Then
                     cmdFind.Connection.Close()
                 End If
                 'Clear Search Criteria
@@ -1462,9 +1481,10 @@ Public Class Database
                 System.Diagnostics.EventLog.CreateEventSource("TFData", "Application")
             End If
 
-            Dim myLog As New System.Diagnostics.EventLog("Application")
-            myLog.Source = "TFData"
-            myLog.WriteEntry(Message, Type)
+            Using myLog As New System.Diagnostics.EventLog("Application")
+                myLog.Source = "TFData"
+                myLog.WriteEntry(Message, Type)
+            End Using
         End SyncLock
     End Sub
 

@@ -109,4 +109,16 @@ Public Class DatabaseTests
         Assert.True(db.GetDatabaseExists("PelnoLioDB1"))
         Assert.False(db.GetDatabaseExists("PelnoLioDB2"))
     End Sub
+
+    <Fact>
+    Public Sub SumInsideATransactionLeavesTheTransactionToCommit()
+        Dim db As Database = TFSites()
+        db.JoinTransaction()
+        NewSite(db, "Summed Site", False)
+        db.DBSumQuery(db.TableAdapters.Sites.DataAdapter, "SiteID")
+        db.CommitTransaction()
+
+        Assert.Equal(1, CInt(db.SQLScalar("SELECT COUNT(*) FROM Sites WHERE Name = 'Summed Site'")))
+        db.CloseConnection()
+    End Sub
 End Class
