@@ -147,9 +147,9 @@ Public Class Registry
             Database.SQLNonQueryNoTimeout(SQL)
             SQL = "CREATE TABLE RegPriorityAssignments (Name char(50) PRIMARY KEY NOT NULL, Priority int NOT NULL)"
             Database.SQLNonQueryNoTimeout(SQL)
-            ' Name is the primary key here, so this expects each name to appear at only one
-            ' priority.
-            SQL = "INSERT INTO RegPriorityAssignments(Name, Priority) SELECT DISTINCT Name, Priority FROM Registry"
+            ' Name is the primary key here, so a name found at more than one priority is
+            ' assigned its highest one.
+            SQL = "INSERT INTO RegPriorityAssignments(Name, Priority) SELECT Name, MAX(Priority) FROM Registry GROUP BY Name"
             Database.SQLNonQueryNoTimeout(SQL)
         End If
         Me.CacheEnabled = CacheEnabled
@@ -183,6 +183,7 @@ Public Class Registry
 
         Dim dtr As IDataReader
         dtr = Database.GetReader("SELECT r.Name, r.Value, r.ID, r.Priority FROM Registry AS r JOIN RegPriorityAssignments AS ra on r.Name = ra.Name WHERE r.Priority = ra.Priority AND r.CacheItem = 1 ")
+        Try
         While dtr.Read
             Dim ValueForPriority As Integer = GetIDForPriority(dtr.Item("Priority"))
             ' Only the row for this instance's ID at that priority is kept, e.g. a Site row is
@@ -194,8 +195,10 @@ Public Class Registry
                 End If
             End If
         End While
-        dtr.Close()
-        Database.CloseConnection()
+        Finally
+            dtr.Close()
+            Database.CloseConnection()
+        End Try
 
     End Function
 
@@ -250,6 +253,7 @@ Public Class Registry
         Else
             'if the value is not in the cache then look it up at the priority assigned to the setting
             Dim oValue
+            Dim bFound As Boolean = False
             Dim Priority As Priority = GetSettingPriorityDB(sName, Database)
 
             ' Without an assignment the Registry table is not queried at all.
@@ -266,12 +270,13 @@ Public Class Registry
                 Else
                     'if a record is found then use that value
                     sReturnValue = oValue
+                    bFound = True
                 End If
             End If
             'update the cache for getting all like this because it should make sure that a global value won't screw up future call
-            If _CacheEnabled AndAlso UseCache Then
-                ' The default is cached too, so later cached reads return it even though no row
-                ' exists; the cached copy is trimmed, this call's return is not.
+            If _CacheEnabled AndAlso UseCache AndAlso bFound Then
+                ' Only a stored value is cached, not the default; the cached copy is trimmed,
+                ' this call's return is not.
                 If dctRegistryCache.ContainsKey(Trim(sName)) Then
                     dctRegistryCache.Item(Trim(sName)) = Trim(sReturnValue)
                 Else
@@ -455,8 +460,8 @@ Public Class Registry
     End Function
 
     ''' <summary>
-    ''' Deletes the name's rows at every priority and ID; a prior value limits which rows go, but
-    ''' the assignment is always removed.
+    ''' Deletes the name's rows at every priority and ID; a prior value limits which rows go, and
+    ''' the assignment is removed once no rows remain.
     ''' </summary>
     Public Function DeleteSettingDB(ByVal sName As String, ByVal SiteID As Long, ByVal StationID As Long, ByVal UserID As Long, ByVal bSiteWideSetting As Boolean, ByVal bAllUsersSetting As Boolean, Database As Database, Optional ByVal Cache As Boolean = True, Optional ByVal sPriorValue As String = "") As String
         Dim sReturnValue As String
@@ -473,7 +478,7 @@ Public Class Registry
         Database.SQLNonQuery(sSQL, False, paramBindings)
 
         'now delete its priority assignment
-        sSQL = "DELETE FROM RegPriorityAssignments WHERE Name = @Name"
+        sSQL = "DELETE FROM RegPriorityAssignments WHERE Name = @Name AND NOT EXISTS (SELECT 1 FROM Registry WHERE Name = @Name)"
         Database.SQLNonQuery(sSQL, False, New ArrayList From {New SqlParameter("@Name", If(sName, String.Empty))})
 
         'remove the setting from the site cache if it exists if using a cache and it should be in there

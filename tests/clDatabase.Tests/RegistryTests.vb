@@ -34,4 +34,19 @@ Public Class RegistryTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub DeleteWithAnOutdatedPriorValueLeavesTheSettingReadable()
+        Dim db As Database = _Fixture.SiteDatabase()
+        Try
+            Dim site As New Registry(db, 1, 0, 11, 5, False)
+            site.SaveSettingDB("DrawerLabel", "Main", db, False)
+
+            ' The value changed since it was read as "Old": nothing is deleted, and it still reads.
+            site.DeleteSettingDB("DrawerLabel", 1, 0, 0, True, True, db, False, "Old")
+            Assert.Equal("Main", site.GetSettingDB("DrawerLabel", "None", db))
+        Finally
+            db.CloseConnection()
+        End Try
+    End Sub
+
 End Class
