@@ -124,7 +124,7 @@ Partial Public Class RequestFiller
                              OrElse (Globals.GlobalSettings.UserOptions.CalbemexDebitInterfaceEnabled _
                              AndAlso Not Globals.GlobalSettings.UserOptions.CalbemexSCPAppendPhoneOrderID))) Then
                         ' Error checking
-                        If IsNumeric(strPIN) AndAlso (CDbl(strPIN) >= iMinPIN AndAlso CDbl(strPIN) <= iPINMax) Or CDbl(strPIN) = 0 Then
+                        If IsNumeric(strPIN) AndAlso ((CDbl(strPIN) >= iMinPIN AndAlso CDbl(strPIN) <= iPINMax) OrElse CDbl(strPIN) = 0) Then
                             ' A requested PIN of 0 asks for a generated one. Draws repeat until no
                             ' resident already has that phone PIN.
                             If CDbl(strPIN) = 0 Then
@@ -380,8 +380,6 @@ Partial Public Class RequestFiller
         If _BlockBondUpdates Then
             Return False
         End If
-        _BlockBondUpdates = True
-
         Dim result As Boolean
         Dim k As KioskTransaction
         Globals.GlobalSettings.Database.JoinTransaction()
