@@ -22,7 +22,7 @@ Partial Public Class RequestFiller
             'COMMISSARY ITEMS:
             kioskProduct = FindProductByOrderCodeAndIsOnsiteItem(CStr(sTokens(5)))
         End If
-        If GlobalSettings.UserOptions.BlockOrdering Then
+        If GlobalSettings.UserOptions.BlockOrdering OrElse resident Is Nothing Then
             qty = New SetQuantityResponse
             qty.Type = SetQuantityResponse.SetQuantityResponseType.CommissaryBlocked
             qty.ErrorMessage = "Ordering temporarily disabled."
@@ -84,7 +84,7 @@ Partial Public Class RequestFiller
         res.Append(";")
         res.Append(cartTotal)
         res.Append(";")
-        res.Append(resident.GetPrimaryAccountBalance() - cartTotal)
+        res.Append(If(resident IsNot Nothing, resident.GetPrimaryAccountBalance() - cartTotal, 0))
         res.Append(";")
         res.Append(qty.ErrorMessage)
         res.Append(";")

@@ -475,7 +475,7 @@ Partial Public Class RequestFiller
 
         End If
 
-        Return l_CorrectPIN.ToString + ";" + l_ResidentList(0).GUIDRef.ToString
+        Return l_CorrectPIN.ToString + ";" + If(l_ResidentList.Count > 0, l_ResidentList(0).GUIDRef.ToString, "")
     End Function
 
     Private Function ProcessCreatePassword(ByVal sTokens() As String) As String
@@ -566,7 +566,7 @@ Partial Public Class RequestFiller
 
         l_sb.Append(CInt(l_Result))
         l_sb.Append(";")
-        If l_ISS.Count > 0 Then
+        If l_ISS.Count > 0 AndAlso l_Result = CreatePasswordSecureResponse.Success Then
             l_sb.Append(l_ISS(0).PhonePassword)
         Else
             l_sb.Append(0)
@@ -606,7 +606,7 @@ Partial Public Class RequestFiller
         Dim l_OrderingBlockedDueToPhoneBalance As Boolean = False
         Dim l_CommissaryOrderingEnabled As Boolean = True
 
-        If Globals.GlobalSettings.UserOptions.PhoneCommissaryOrderingEnabled Then
+        If Globals.GlobalSettings.UserOptions.PhoneCommissaryOrderingEnabled AndAlso l_Entity IsNot Nothing Then
             l_OrderingBlockedDueToPhoneBalance = modMisc.IsOrderingBlocked(l_Entity.ResidentIDString)
             If l_OrderingBlockedDueToPhoneBalance Then
                 l_CommissaryOrderingEnabled = False
@@ -633,7 +633,7 @@ Partial Public Class RequestFiller
         End If
 
         Dim l_sb As New Text.StringBuilder
-        Dim orderTotal As Integer = GetOrderTotal(l_Entity, l_Decoy)
+        Dim orderTotal As Integer = If(l_Entity IsNot Nothing, GetOrderTotal(l_Entity, l_Decoy), 0)
 
 
         l_sb.Append(l_NewProdQuantity)
@@ -644,7 +644,7 @@ Partial Public Class RequestFiller
         l_sb.Append(";")
         l_sb.Append(orderTotal) 'insert order total
         l_sb.Append(";")
-        l_sb.Append(l_Entity.GetPrimaryAccountBalance - orderTotal) 'insert account balance
+        l_sb.Append(If(l_Entity IsNot Nothing, l_Entity.GetPrimaryAccountBalance - orderTotal, 0)) 'insert account balance
 
         Dim l_Response As String
         l_Response = l_sb.ToString
@@ -663,7 +663,7 @@ Partial Public Class RequestFiller
         Dim l_OrderingBlockedDueToPhoneBalance As Boolean = False
         Dim l_CommissaryOrderingEnabled As Boolean = True
 
-        If Globals.GlobalSettings.UserOptions.PhoneCommissaryOrderingEnabled Then
+        If Globals.GlobalSettings.UserOptions.PhoneCommissaryOrderingEnabled AndAlso l_ISS IsNot Nothing Then
             l_OrderingBlockedDueToPhoneBalance = modMisc.IsOrderingBlocked(l_ISS.ResidentIDString)
             If l_OrderingBlockedDueToPhoneBalance Then
                 l_CommissaryOrderingEnabled = False

@@ -113,4 +113,18 @@ Public Class EmailConnectorTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A phone caller changing his passcode (CREATEPASSWORDSECURE: the resident, the new passcode, the
+    ''' old one) who gives a wrong old passcode gets the mismatch code (2) and no passcode back.
+    ''' </summary>
+    <Fact>
+    Public Sub AWrongOldPasscodeIsAnsweredWithoutTheStoredPasscode()
+        _Fixture.LogIn()
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("PIN6", FinancialEntity.EntityGroupEnum.Resident, 0)
+        Resident.PhonePassword = 4321
+        Resident.DBUpdate()
+        Dim Reply As String = New EmailConnector.RequestFiller().FillRequest("REQUEST;SITE;PIN6;CREATEPASSWORDSECURE;PIN6;5678;1111")
+        Assert.Equal("RESULT;PIN6;" & Globals.GlobalSettings.UserOptions.PhoneSiteCode & ";CREATEPASSWORDSECURE;2;0;", Reply)
+    End Sub
+
 End Class
