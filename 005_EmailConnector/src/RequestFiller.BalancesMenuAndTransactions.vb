@@ -88,7 +88,7 @@ Partial Public Class RequestFiller
         'Get Registry Setting
         '18
         'ControlName
-        Dim RegistrySetting As String
+        Dim RegistrySetting As String = ""
         Dim ParameterNames(0) As String
         Dim ParameterValues(0) As String
         Dim ParameterModifiers(0) As ParameterModifier
@@ -361,7 +361,7 @@ Partial Public Class RequestFiller
                     Case Transaction.TransactionType.ReverseCCRefund
                         flag2 = False
                     Case Transaction.TransactionType.ExternalOrderPayment
-                        flag2 = True
+                        flag2 = Not OnlyBonds
                     Case Else
                         If OnlyBonds Then
                             flag2 = False
