@@ -110,6 +110,7 @@ Partial Public Class RequestFiller
                             Globals.GlobalSettings.Database.CommitTransaction()
                         Else
                             EventLogEntry(Me.GetType(), "Gold Pass Refund TransID was zero.  Not creating financial interface. GoldPass ID is " & guidPosting.ToString, EventLogType.Warning)
+                            Globals.GlobalSettings.Database.RollbackTransaction()
                             resultCodes = GoldPassBillResultCodes.Failure
                         End If
 
@@ -128,7 +129,7 @@ Partial Public Class RequestFiller
                     resultCodes = GoldPassBillResultCodes.Failure
                 End If
             Else
-                EventLogEntry(Me.GetType(), "Failed to find gold pass bill: " & sTokens(7), EventLogType.Error)
+                EventLogEntry(Me.GetType(), "Failed to find gold pass bill: " & If(sTokens.Length > 7, sTokens(7), String.Empty), EventLogType.Error)
                 resultCodes = GoldPassBillResultCodes.Failure
             End If
 
