@@ -141,10 +141,12 @@ Partial Public Class RequestFiller
                 row("InvoiceDetailID") = currentDetail.InvoiceDetailID
                 row("QuantityShipped") = currentDetail.QtyShipped
                 row("QuantityReceived") = currentDetail.QtyShipped - currentDetail.QtyCredited - currentDetail.QtyPendingCredit
-                row("ReceiptNumber") = currentTransaction.TransactionID
-                row("ProductCode") = currentProduct.OrderCode
-                row("ProductNameEN") = currentProduct.ShortDescription
-                row("ProductNameSP") = currentProduct.ShortDescriptionSpanish
+                If currentTransaction IsNot Nothing Then row("ReceiptNumber") = currentTransaction.TransactionID
+                If currentProduct IsNot Nothing Then
+                    row("ProductCode") = currentProduct.OrderCode
+                    row("ProductNameEN") = currentProduct.ShortDescription
+                    row("ProductNameSP") = currentProduct.ShortDescriptionSpanish
+                End If
                 row("DateConfirmed") = #1/1/1900#
                 ds.Tables("Orders").Rows.Add(row)
             Next
@@ -198,7 +200,7 @@ Partial Public Class RequestFiller
                 Dim row As DataRow = ds.Tables("Orders").NewRow()
                 row("InvoiceID") = inv.InvoiceID
                 row("InvoiceReference") = inv.Reference
-                row("ReceiptNumber") = t.TransactionID
+                If t IsNot Nothing Then row("ReceiptNumber") = t.TransactionID
                 row("DatePosted") = inv.DateFinalized
                 row("EntityGUID") = entities(0).GUIDRef
                 ds.Tables("Orders").Rows.Add(row)
@@ -235,9 +237,9 @@ Partial Public Class RequestFiller
             Dim riDetail As ResidentInvoiceDetail = Nothing
 
 
-            residentDetails.ActivateFilter("InvoiceID = " & i.InvoiceID & " AND ResidentEntityID = " & e.EntityID, String.Empty, DataViewRowState.CurrentRows)
-
             Try
+                residentDetails.ActivateFilter("InvoiceID = " & i.InvoiceID & " AND ResidentEntityID = " & e.EntityID, String.Empty, DataViewRowState.CurrentRows)
+
                 If residentDetails.Count > 0 Then
                     riDetail = residentDetails(0)
                 Else
@@ -253,7 +255,7 @@ Partial Public Class RequestFiller
                 End If
                 invoicedetail.DBUpdate(Nothing)
                 If InvoiceDetailIDList.Contains(riDetail.ResidentInvoiceDetailID) = False Then
-                    If row.Item("UserCode") IsNot Nothing AndAlso CStr(row.Item("UserCode")).Length > 0 Then
+                    If Not IsDBNull(row.Item("UserCode")) AndAlso row.Item("UserCode") IsNot Nothing AndAlso CStr(row.Item("UserCode")).Length > 0 Then
                         user = users.Find(UserList.FindEnum.ByBarcode, row.Item("UserCode"))
                     End If
                     riDetail.DateConfirmed = CDate(row.Item("DateConfirmed"))
@@ -269,7 +271,7 @@ Partial Public Class RequestFiller
                     errorList.Append(",")
                 End If
                 EventLogEntry([GetType](), ex.Message, EventLogType.Error)
-                errorList.Append(invoicedetail.InvoiceDetailID)
+                errorList.Append(row.Item("InvoiceDetailID"))
             End Try
             residentDetails.DeactivateFilter()
         Next row
@@ -380,7 +382,7 @@ Partial Public Class RequestFiller
                         Case Else
                             fE.PhonePassword = NextSecureNumber(100000, 999999)
                     End Select
-                    newPIN = fE.Birthday.ToString("MMdd")
+                    newPIN = CStr(fE.PhonePassword)
                 ElseIf GlobalSettings.UserOptions.PhonePINSetRandomOnReset Then
                     Do Until (IsNumeric(newPIN) AndAlso ((CDbl(newPIN) >= 100000 AndAlso CDbl(newPIN) <= 999999) Or CDbl(newPIN) = 0))
                         Dim ent As New FinancialEntityList()
