@@ -20,6 +20,9 @@ Partial Public Class RequestFiller
         Dim lEntity As FinancialEntity
 
         lEntity = FindEntityByGUID(sTokens(4))
+        If lEntity Is Nothing Then
+            Return SerializeBase64(sMessage.ToString)
+        End If
 
         If sTokens.Length = 5 Then
             'Get all restriction id's with this entity manually assigned
