@@ -440,6 +440,8 @@ Public Class IVR
         ' Repeats until a charge succeeds (done) or the caller gives up, stays silent, or gets a
         ' failure code 4 (noGo).
         While noGo = False And done = False
+            Counter = 0
+            PaymentMethodArray = New ArrayList
 
             ' Methods are read in pages of up to nine, numbered 1 to 9. When a tenth method
             ' arrives, the current page is offered, and "0" starts a new page with that method.
@@ -485,7 +487,7 @@ Public Class IVR
 
                                 If Counter >= Val(paymentSelection) Then
 
-                                    PaymentMethod2 = PaymentMethodArray(Val(paymentSelection) - 1).FacilityName
+                                    PaymentMethod2 = PaymentMethodArray(Val(paymentSelection) - 1)
 
                                     If ConfirmPaymentMethod(PaymentMethod2, cfg, lineData) Then
 
@@ -538,7 +540,7 @@ CardSelectionEnd:
                         ' page. For example, "5" is refused when the page holds four methods.
                         If Counter >= Val(paymentSelection) Then
 
-                            PaymentMethod = PaymentMethodArray(Val(paymentSelection) - 1).FacilityName
+                            PaymentMethod = PaymentMethodArray(Val(paymentSelection) - 1)
 
                             If ConfirmPaymentMethod(PaymentMethod, cfg, lineData) Then
                                 SelectedPaymentMethod = PaymentMethod
@@ -575,6 +577,7 @@ CardSelectionEnd:
                             _Prompts.CardProcessError()
                     End Select
                 End If
+                SelectedPaymentMethod = Nothing
             End If
 
         End While
