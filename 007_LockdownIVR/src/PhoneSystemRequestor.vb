@@ -527,7 +527,7 @@ Public Class PhoneSystemRequestor : Implements IDisposable
 
                 If Response(CommandPrefix.Token) = NotConnectedResponse Then
                     Throw New NotConnectedException("Server reported Lockdown was not connected with site code " & _SiteCode)
-                ElseIf String.Compare(Response(CommandPrefix.Command), ResultError, True) = 0 Then
+                ElseIf Response.Length > CommandPrefix.Command AndAlso String.Compare(Response(CommandPrefix.Command), ResultError, True) = 0 Then
                     Dim Temp As String
 
                     Temp = "The remote service encountered an error."
@@ -546,6 +546,7 @@ Public Class PhoneSystemRequestor : Implements IDisposable
                 needsToSend = True
                 SendTry += 1
                 TimeOutCounter = 0
+                Response = Nothing
 
                 LogEntry("Did not receive a response to the request from Site " & _SiteCode & " Retrying...", _LineData)
             End If
