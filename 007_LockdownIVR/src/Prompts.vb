@@ -366,6 +366,7 @@ Public Class Prompts
     Public Function ItemNotChanged() As CTI32NetLib.cti.TermCode
         Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.ItemNotChanged)), TermCode)
+        Return TermCode
     End Function
 
     ' play Updated order is
@@ -664,6 +665,7 @@ Public Class Prompts
     Public Function YouOwe() As CTI32NetLib.cti.TermCode
         Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.YouOwe)), TermCode)
+        Return TermCode
 
     End Function
 
@@ -671,18 +673,21 @@ Public Class Prompts
     Public Function NoDebt() As CTI32NetLib.cti.TermCode
         Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.NoDebt)), TermCode)
+        Return TermCode
     End Function
 
     ' play enter amount of money
     Public Function EnterAmmount() As CTI32NetLib.cti.TermCode
         Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.EnterAmount)), TermCode)
+        Return TermCode
     End Function
 
     ' play not enouge money
     Public Function NotEnoughMoney() As CTI32NetLib.cti.TermCode
         Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.NotEnoughMoney)), TermCode)
+        Return TermCode
     End Function
 
     'play you have entered
@@ -697,12 +702,14 @@ Public Class Prompts
     Public Function IsCorrect() As CTI32NetLib.cti.TermCode
         Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.IsCorrect)), TermCode)
+        Return TermCode
     End Function
 
     'Play is not correct
     Public Function IsIncorrect() As CTI32NetLib.cti.TermCode
         Dim TermCode As CTI32NetLib.cti.TermCode = CTI32NetLib.cti.TermCode.TM_NORMTERM
         Play(CStr(_WavHash.Item(WavFiles.IsIncorrect)), TermCode)
+        Return TermCode
     End Function
     'You have ordered for Amount
     Public Function YouHaveOrderd(ByVal Amount As Integer) As CTI32NetLib.cti.TermCode
