@@ -168,11 +168,15 @@ Partial Public Class LockdownService
 
                 Try
                     ' Restrictions are posted in ascending PostOnlyItemsWithin order. An exception
-                    ' ends the loop, and later restrictions are left for another pass.
+                    ' from one restriction is logged, and the loop goes on to the next.
                     PostingRestrictions.ActivateFilter("", "PostOnlyItemsWithin ASC", DataViewRowState.CurrentRows)
 
                     For Each Restrict As Restriction In PostingRestrictions
-                        PostOrders(Restrict)
+                        Try
+                            PostOrders(Restrict)
+                        Catch ex As Exception
+                            EventLogEntry(ex.ToString, EventLogType.Error)
+                        End Try
                     Next
 
                 Catch ex As Exception
