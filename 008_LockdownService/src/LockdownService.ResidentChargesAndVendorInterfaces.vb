@@ -49,10 +49,10 @@ Partial Public Class LockdownService
                             ' The archive name is the original name plus a dot and a 14-digit
                             ' month, day, year, hour, minute, second stamp. This keeps repeated
                             ' file names apart unless two are archived within the same second.
-                            fiInterface.MoveTo(Path.Combine(Path.Combine(importDirectory.FullName, "Archive"), fiInterface.Name & "." & DateTime.Now.ToString("MMddyyyyhhmmss")))
+                            fiInterface.MoveTo(Path.Combine(Path.Combine(importDirectory.FullName, "Archive"), fiInterface.Name & "." & DateTime.Now.ToString("MMddyyyyHHmmss")))
                         Catch ex As Exception
                             ' If this move throws, the outer Catch logs the error instead.
-                            fiInterface.MoveTo(Path.Combine(Path.Combine(importDirectory.FullName, "Failures"), fiInterface.Name & "." & DateTime.Now.ToString("MMddyyyyhhmmss")))
+                            fiInterface.MoveTo(Path.Combine(Path.Combine(importDirectory.FullName, "Failures"), fiInterface.Name & "." & DateTime.Now.ToString("MMddyyyyHHmmss")))
                             EventLogEntry("Lockdown St. Belvonia's Charge Interface Error: " & vbNewLine & ex.Message, EventLogType.Error)
                         End Try
                     End If
@@ -92,9 +92,9 @@ Partial Public Class LockdownService
                             Dim io As New ZalnoriaChargeIO
                             io.FileName = fiInterface.FullName
                             io.Import()
-                            fiInterface.MoveTo(Path.Combine(Path.Combine(importDirectory.FullName, "Archive"), fiInterface.Name & "." & DateTime.Now.ToString("MMddyyyyhhmmss")))
+                            fiInterface.MoveTo(Path.Combine(Path.Combine(importDirectory.FullName, "Archive"), fiInterface.Name & "." & DateTime.Now.ToString("MMddyyyyHHmmss")))
                         Catch ex As Exception
-                            fiInterface.MoveTo(Path.Combine(Path.Combine(importDirectory.FullName, "Failures"), fiInterface.Name & "." & DateTime.Now.ToString("MMddyyyyhhmmss")))
+                            fiInterface.MoveTo(Path.Combine(Path.Combine(importDirectory.FullName, "Failures"), fiInterface.Name & "." & DateTime.Now.ToString("MMddyyyyHHmmss")))
                             EventLogEntry("Lockdown Zalnoria Charge Interface Error: " & vbNewLine & ex.Message, EventLogType.Error)
                         End Try
                     End If
@@ -157,9 +157,9 @@ Partial Public Class LockdownService
                             ' Selects charge mode on the interface that also handles bonds.
                             io.ImportBondOrCharge = NorrofenBondingChargeInterface.BondOrCharge.CHARGE
                             io.Import()
-                            fiInterface.MoveTo(Path.Combine(Path.Combine(importDirectory.FullName, "Archive"), fiInterface.Name & "." & DateTime.Now.ToString("MMddyyyyhhmmss")))
+                            fiInterface.MoveTo(Path.Combine(Path.Combine(importDirectory.FullName, "Archive"), fiInterface.Name & "." & DateTime.Now.ToString("MMddyyyyHHmmss")))
                         Catch ex As Exception
-                            fiInterface.MoveTo(Path.Combine(Path.Combine(importDirectory.FullName, "Failures"), fiInterface.Name & "." & DateTime.Now.ToString("MMddyyyyhhmmss")))
+                            fiInterface.MoveTo(Path.Combine(Path.Combine(importDirectory.FullName, "Failures"), fiInterface.Name & "." & DateTime.Now.ToString("MMddyyyyHHmmss")))
                             EventLogEntry("Lockdown Norrofen Charge Interface Error: " & vbNewLine & ex.Message, EventLogType.Error)
                         End Try
                     End If
@@ -200,7 +200,7 @@ Partial Public Class LockdownService
                     Dim fileArray As FileInfo() = importDirectory.GetFiles("InventoryAdjust_*.txt")
                     For Each fi As FileInfo In fileArray
                         Dim fileToArchive As String
-                        Dim archivedFile As String
+                        Dim archivedFile As String = String.Empty
                         Try
                             ' Files created less than a minute ago are skipped and picked up on a
                             ' later pass, which gives the writer time to finish. Both sides of the
@@ -218,7 +218,7 @@ Partial Public Class LockdownService
                                     ' Copy with overwrite and then delete, instead of a move. An
                                     ' existing archive entry with the same name is replaced. The
                                     ' 14-digit stamp is appended with no dot separator.
-                                    fi.CopyTo(Path.Combine(importDirectory.FullName, "Archive\" & fi.Name & DateTime.Now.ToString("MMddyyyyhhmmss")), True)
+                                    fi.CopyTo(Path.Combine(importDirectory.FullName, "Archive\" & fi.Name & DateTime.Now.ToString("MMddyyyyHHmmss")), True)
                                     fi.Delete()
                                 End If
                             End If
@@ -264,7 +264,7 @@ Partial Public Class LockdownService
                                     If Not Directory.Exists(Path.Combine(importDirectory.FullName, "Failures")) Then
                                         Directory.CreateDirectory(Path.Combine(importDirectory.FullName, "Failures"))
                                     End If
-                                    archivedFile = fi.Name & DateTime.Now.ToString("MMddyyyyhhmmss")
+                                    archivedFile = fi.Name & DateTime.Now.ToString("MMddyyyyHHmmss")
                                     fileToArchive = Path.Combine(importDirectory.FullName, "Failures\" & archivedFile)
                                     fi.CopyTo(fileToArchive, True)
                                     fi.Delete()
@@ -318,7 +318,7 @@ Partial Public Class LockdownService
                             End If
                             ' Archive names append the stamp directly to the original name.
                             ' Overwrite is on, so a same-named archive entry is replaced.
-                            fi.CopyTo(Path.Combine(importFolder.FullName, "Archive/" & fi.Name & DateTime.Now.ToString("MMddyyyyhhmmss")), True)
+                            fi.CopyTo(Path.Combine(importFolder.FullName, "Archive/" & fi.Name & DateTime.Now.ToString("MMddyyyyHHmmss")), True)
                             fi.Delete()
                         End If
                     Catch ex As Exception
@@ -327,7 +327,7 @@ Partial Public Class LockdownService
                                 If Not Directory.Exists(Path.Combine(importFolder.FullName, "Failures")) Then
                                     Directory.CreateDirectory(Path.Combine(importFolder.FullName, "Failures"))
                                 End If
-                                fi.CopyTo(Path.Combine(importFolder.FullName, "Failures/" & fi.Name & DateTime.Now.ToString("MMddyyyyhhmmss")), True)
+                                fi.CopyTo(Path.Combine(importFolder.FullName, "Failures/" & fi.Name & DateTime.Now.ToString("MMddyyyyHHmmss")), True)
                                 fi.Delete()
                             End If
                         Catch innerEx As Exception
@@ -361,7 +361,7 @@ Partial Public Class LockdownService
                             ' Sets the file's last-write time to the moment of processing before
                             ' it is copied, so the archived copy carries that time.
                             fi.LastWriteTime = DateTime.Now
-                            fi.CopyTo(Path.Combine(importFolder.FullName, "Archive/" & fi.Name & DateTime.Now.ToString("MMddyyyyhhmmss")), True)
+                            fi.CopyTo(Path.Combine(importFolder.FullName, "Archive/" & fi.Name & DateTime.Now.ToString("MMddyyyyHHmmss")), True)
                             fi.Delete()
                         End If
                     Catch ex As Exception
@@ -371,7 +371,7 @@ Partial Public Class LockdownService
                                     Directory.CreateDirectory(Path.Combine(importFolder.FullName, "Failures"))
                                 End If
                                 fi.LastWriteTime = DateTime.Now
-                                fi.CopyTo(Path.Combine(importFolder.FullName, "Failures/" & fi.Name & DateTime.Now.ToString("MMddyyyyhhmmss")), True)
+                                fi.CopyTo(Path.Combine(importFolder.FullName, "Failures/" & fi.Name & DateTime.Now.ToString("MMddyyyyHHmmss")), True)
                                 fi.Delete()
                             End If
                         Catch innerEx As Exception
@@ -421,7 +421,7 @@ Partial Public Class LockdownService
                             If Not Directory.Exists(Path.Combine(importFolder.FullName, "Archive")) Then
                                 Directory.CreateDirectory(Path.Combine(importFolder.FullName, "Archive"))
                             End If
-                            fi.CopyTo(Path.Combine(importFolder.FullName, "Archive/" & fi.Name & DateTime.Now.ToString("MMddyyyyhhmmss")), True)
+                            fi.CopyTo(Path.Combine(importFolder.FullName, "Archive/" & fi.Name & DateTime.Now.ToString("MMddyyyyHHmmss")), True)
                             fi.Delete()
                         End If
                     Catch ex As Exception
@@ -430,7 +430,7 @@ Partial Public Class LockdownService
                                 If Not Directory.Exists(Path.Combine(importFolder.FullName, "Failures")) Then
                                     Directory.CreateDirectory(Path.Combine(importFolder.FullName, "Failures"))
                                 End If
-                                fi.CopyTo(Path.Combine(importFolder.FullName, "Failures/" & fi.Name & DateTime.Now.ToString("MMddyyyyhhmmss")), True)
+                                fi.CopyTo(Path.Combine(importFolder.FullName, "Failures/" & fi.Name & DateTime.Now.ToString("MMddyyyyHHmmss")), True)
                                 fi.Delete()
                             End If
                         Catch innerEx As Exception
