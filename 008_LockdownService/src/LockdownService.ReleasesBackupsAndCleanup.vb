@@ -360,7 +360,7 @@ Partial Public Class LockdownService
             EventLogEntry(ex.ToString(), EventLogType.Error)
             ' always stop listening if there is an error
             Connection.StopListening()
-            NetworkComms.RemoveGlobalIncomingUnmanagedPacketHandler()
+            NetworkComms.RemoveGlobalIncomingPacketHandler("LDSRVPROBE")
             ' Rethrows after the cleanup so the caller still sees the failure.
             Throw
         End Try
