@@ -43,6 +43,7 @@ Partial Public Class LockdownService
                 Dim wrFund As FinancialEntity = Nothing
 
                 For Each p In WRProperties
+                    wrFund = Nothing
                     'first check if resident has to be considered:
                     Try
                         Dim cardBalance As Long = DebitCardsTokenized.GetCardBalanceLong(p.ItemNumber)
