@@ -40,7 +40,7 @@ Partial Public Class LockdownService
 
             LogToLog4Net("Ten second processing is " & CStr(_TenSecProcessing), EventLogType.Debug, Log4NetLog)
             ' _TenSecProcessing is the guard against overlapping ticks. It is set before any work
-            ' starts and cleared only after every user has been processed, or in the outer Catch,
+            ' starts and cleared only after every user has been processed, when no site is found, or in the outer Catch,
             ' so an Elapsed event raised while a tick is still working goes to the stall check
             ' below.
             If _TenSecProcessing = False Then
@@ -388,7 +388,7 @@ Partial Public Class LockdownService
                                         Dim fio As New NewWorldResidentIOMSD
                                         Dim fi As IO.FileInfo() = di.GetFiles("*.txt")
                                         For Each fiFile As IO.FileInfo In fi
-                                            If Date.Now.Subtract(fiFile.CreationTime).Seconds > 15 Then
+                                            If Date.Now.Subtract(fiFile.CreationTime).TotalSeconds > 15 Then
                                                 Try
                                                     fio = New NewWorldResidentIOMSD
                                                     fio.FileName = fiFile.FullName
@@ -397,9 +397,9 @@ Partial Public Class LockdownService
                                                     If fiFile.Exists = True Then
                                                         Dim aid As New IO.DirectoryInfo(System.IO.Path.Combine(Globals.GlobalSettings.UserOptions.ImportFolder, "Archive"))
                                                         If aid.Exists = False Then aid.Create()
-                                                        ' This archive suffix has no hour field, unlike the
-                                                        ' Failures suffix below, which includes the hour.
-                                                        fiFile.MoveTo(System.IO.Path.Combine(aid.FullName, fiFile.Name & Date.Now.ToString("MMddyyyymmss")))
+                                                        ' This archive suffix has a 24-hour hour field, while the
+                                                        ' Failures suffix below uses a 12-hour one.
+                                                        fiFile.MoveTo(System.IO.Path.Combine(aid.FullName, fiFile.Name & Date.Now.ToString("MMddyyyyHHmmss")))
                                                     End If
                                                 Catch ex As Exception
                                                     Try
@@ -440,7 +440,7 @@ Partial Public Class LockdownService
                                         Dim fio As New NewWorldTelrozaMD
                                         Dim fi As IO.FileInfo() = di.GetFiles("*.txt")
                                         For Each fiFile As IO.FileInfo In fi
-                                            If Date.Now.Subtract(fiFile.CreationTime).Seconds > 15 Then
+                                            If Date.Now.Subtract(fiFile.CreationTime).TotalSeconds > 15 Then
                                                 Try
                                                     fio = New NewWorldTelrozaMD
                                                     fio.FileName = fiFile.FullName
@@ -485,7 +485,7 @@ Partial Public Class LockdownService
                                         Dim fio As New NewWorldMSDBondingIO
                                         Dim fi As IO.FileInfo() = di.GetFiles("*.csv")
                                         For Each fiFile As IO.FileInfo In fi
-                                            If Date.Now.Subtract(fiFile.CreationTime).Seconds > 15 Then
+                                            If Date.Now.Subtract(fiFile.CreationTime).TotalSeconds > 15 Then
                                                 Try
                                                     fio = New NewWorldMSDBondingIO
                                                     fio.FileName = fiFile.FullName
@@ -877,6 +877,7 @@ Partial Public Class LockdownService
                     _TenSecProcessing = False
                 Else
                     EventLogEntry("Missing Lockdown Site", EventLogType.Error)
+                    _TenSecProcessing = False
                 End If
                 ' These resets also run when no site was found, so the minute cadence keeps
                 ' counting even on ticks that did no user work.
@@ -885,7 +886,7 @@ Partial Public Class LockdownService
             Else
                 ' The stall check is timed from _StartTenSecProcessing, which only a tick that
                 ' starts processing updates.
-                If Date.Now.Subtract(_StartTenSecProcessing).Minutes > 5 Then
+                If Date.Now.Subtract(_StartTenSecProcessing).TotalMinutes > 5 Then
                     ' Send an error report about this issue and wait for something to change.
 
                     'Pick a minute value to use that will allow us more potential time overnight to fix the problem and restart the server.
@@ -900,12 +901,12 @@ Partial Public Class LockdownService
                             Dim u As IAlvoZaKioskService = ServiceWrappers.GetAlvoZaKioskService
                             'If the communication of this message succeeds, then we can mark that we've changed the time for the last time we sent an Email from this service.
                             Dim retVal As Boolean
-                            retVal = u.TFNotification(Globals.GlobalSettings.UserOptions.AlvoZaKioskServiceToken, Globals.GlobalSettings.UserOptions.TFSupportEmail, "Lockdown Service problem at " & Globals.GlobalSettings.Site.Name, "The Lockdown Service has been stuck on processing a task for " & CStr(Date.Now.Subtract(_StartTenSecProcessing).Minutes) & " minutes in the 10 second timer.")
+                            retVal = u.TFNotification(Globals.GlobalSettings.UserOptions.AlvoZaKioskServiceToken, Globals.GlobalSettings.UserOptions.TFSupportEmail, "Lockdown Service problem at " & Globals.GlobalSettings.Site.Name, "The Lockdown Service has been stuck on processing a task for " & CStr(CInt(Floor(Date.Now.Subtract(_StartTenSecProcessing).TotalMinutes))) & " minutes in the 10 second timer.")
                             If retVal Then
                                 _LastEmailTime = Date.Now
                             Else
                                 'if the comm message looks like it failed -- then send the message using regular Email
-                                EMail.SendMailTF(Globals.GlobalSettings.UserOptions.TFSupportEmail, "Lockdown Service problem at " & Globals.GlobalSettings.Site.Name, "The Lockdown Service has been stuck on processing a task for " & CStr(Date.Now.Subtract(_StartTenSecProcessing).Minutes) & " minutes in the 10 second timer.", False, "")
+                                EMail.SendMailTF(Globals.GlobalSettings.UserOptions.TFSupportEmail, "Lockdown Service problem at " & Globals.GlobalSettings.Site.Name, "The Lockdown Service has been stuck on processing a task for " & CStr(CInt(Floor(Date.Now.Subtract(_StartTenSecProcessing).TotalMinutes))) & " minutes in the 10 second timer.", False, "")
                                 _LastEmailTime = Date.Now
                             End If
                         Catch ex As Exception
