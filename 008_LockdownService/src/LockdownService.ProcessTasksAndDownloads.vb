@@ -349,9 +349,10 @@ Partial Public Class LockdownService
                 keyString = RSAEncryptTripleDESKeyIV(keyString, GlobalSettings.UserOptions.LockdownTransferDepositInfoAsymmetricKey) & ".csv"
                 export.FileName = "DepositExport_" & Date.UtcNow.ToString("MMddyyyyhhmmss") & ".csv"
                 export.RemoteTrans = tl
-                Dim outputFS As New FileStream(IO.Path.Combine(exportPath.FullName, keyString), IO.FileMode.Create, IO.FileAccess.Write)
-                export.Export(keyIV).WriteTo(outputFS)
-                outputFS.Close()
+                Using outputFS As New FileStream(IO.Path.Combine(exportPath.FullName, keyString), IO.FileMode.Create, IO.FileAccess.Write)
+                    export.Export(keyIV).WriteTo(outputFS)
+                    outputFS.Close()
+                End Using
                 ' After sorting by TransactionID descending, tl(0) holds the highest ID. That ID
                 ' becomes the watermark for the next export query. CInt throws on IDs above
                 ' Int32.MaxValue, and the watermark then stays where it was.
