@@ -190,9 +190,9 @@ Partial Public Class LockdownService
                         End If
                         ' The file is copied and then deleted rather than moved. Overwrite is
                         ' True, so a copy with the same name replaces the earlier one. The suffix
-                        ' uses "hh", the 12-hour clock with no AM/PM, so copies twelve hours apart
-                        ' can get the same name.
-                        FInfo.CopyTo(IO.Path.Combine(FInfo.Directory.FullName, "Archive/" & FInfo.Name & Now.ToString("MMddyyyyhhmmss")), True)
+                        ' uses "HH", the 24-hour clock, so copies twelve hours apart get different
+                        ' names.
+                        FInfo.CopyTo(IO.Path.Combine(FInfo.Directory.FullName, "Archive/" & FInfo.Name & Now.ToString("MMddyyyyHHmmss")), True)
                         FInfo.Delete()
                     End If
                 End If
@@ -206,7 +206,7 @@ Partial Public Class LockdownService
                 If Not IO.Directory.Exists(IO.Path.Combine(_TFProductImport.FileName, "Failures")) Then
                     IO.Directory.CreateDirectory(IO.Path.Combine(FInfo.Directory.FullName, "Failures"))
                 End If
-                FInfo.CopyTo(IO.Path.Combine(FInfo.Directory.FullName, "Failures/" & FInfo.Name & Now.ToString("MMddyyyyhhmmss")), True)
+                FInfo.CopyTo(IO.Path.Combine(FInfo.Directory.FullName, "Failures/" & FInfo.Name & Now.ToString("MMddyyyyHHmmss")), True)
                 FInfo.Delete()
             End If
             EventLog.WriteEntry("Automatic Product Import Failed:  " & ex.ToString)
@@ -249,7 +249,7 @@ Partial Public Class LockdownService
                         If Not IO.Directory.Exists(IO.Path.Combine(_TFVendImport.FileName, "Archive")) Then
                             IO.Directory.CreateDirectory(IO.Path.Combine(FInfo.Directory.FullName, "Archive"))
                         End If
-                        FInfo.CopyTo(IO.Path.Combine(FInfo.Directory.FullName, "Archive/" & FInfo.Name & Now.ToString("MMddyyyyhhmmss")), True)
+                        FInfo.CopyTo(IO.Path.Combine(FInfo.Directory.FullName, "Archive/" & FInfo.Name & Now.ToString("MMddyyyyHHmmss")), True)
                         FInfo.Delete()
                     End If
                 End If
@@ -260,7 +260,7 @@ Partial Public Class LockdownService
                 If Not IO.Directory.Exists(IO.Path.Combine(_TFVendImport.FileName, "Failures")) Then
                     IO.Directory.CreateDirectory(IO.Path.Combine(FInfo.Directory.FullName, "Failures"))
                 End If
-                FInfo.CopyTo(IO.Path.Combine(FInfo.Directory.FullName, "Failures/" & FInfo.Name & Now.ToString("MMddyyyyhhmmss")), True)
+                FInfo.CopyTo(IO.Path.Combine(FInfo.Directory.FullName, "Failures/" & FInfo.Name & Now.ToString("MMddyyyyHHmmss")), True)
                 FInfo.Delete()
             End If
             EventLog.WriteEntry("Automatic Vending Machine Import Failed:  " & ex.ToString)
@@ -293,7 +293,7 @@ Partial Public Class LockdownService
                         If Not IO.Directory.Exists(IO.Path.Combine(_TFProductImport.FileName, "Archive")) Then
                             IO.Directory.CreateDirectory(IO.Path.Combine(FInfo.Directory.FullName, "Archive"))
                         End If
-                        FInfo.CopyTo(IO.Path.Combine(FInfo.Directory.FullName, "Archive/" & FInfo.Name & Now.ToString("MMddyyyyhhmmss")), True)
+                        FInfo.CopyTo(IO.Path.Combine(FInfo.Directory.FullName, "Archive/" & FInfo.Name & Now.ToString("MMddyyyyHHmmss")), True)
                         FInfo.Delete()
                     End If
                 End If
@@ -304,7 +304,7 @@ Partial Public Class LockdownService
                 If Not IO.Directory.Exists(IO.Path.Combine(_TFProductImport.FileName, "Failures")) Then
                     IO.Directory.CreateDirectory(IO.Path.Combine(FInfo.Directory.FullName, "Failures"))
                 End If
-                FInfo.CopyTo(IO.Path.Combine(FInfo.Directory.FullName, "Failures/" & FInfo.Name & Now.ToString("MMddyyyyhhmmss")), True)
+                FInfo.CopyTo(IO.Path.Combine(FInfo.Directory.FullName, "Failures/" & FInfo.Name & Now.ToString("MMddyyyyHHmmss")), True)
                 FInfo.Delete()
             End If
             EventLog.WriteEntry("Automatic Product Import Failed:  " & ex.ToString)
@@ -372,7 +372,7 @@ Partial Public Class LockdownService
                         If Not IO.Directory.Exists(IO.Path.Combine(_VendorProductImport.FileName, "Archive")) Then
                             IO.Directory.CreateDirectory(IO.Path.Combine(FInfo.Directory.FullName, "Archive"))
                         End If
-                        FInfo.CopyTo(IO.Path.Combine(FInfo.Directory.FullName, "Archive/" & FInfo.Name & Now.ToString("MMddyyyyhhmmss")), True)
+                        FInfo.CopyTo(IO.Path.Combine(FInfo.Directory.FullName, "Archive/" & FInfo.Name & Now.ToString("MMddyyyyHHmmss")), True)
                         FInfo.Delete()
                     End If
                 End If
@@ -383,7 +383,7 @@ Partial Public Class LockdownService
                 If Not IO.Directory.Exists(IO.Path.Combine(_VendorProductImport.FileName, "Failures")) Then
                     IO.Directory.CreateDirectory(IO.Path.Combine(FInfo.Directory.FullName, "Failures"))
                 End If
-                FInfo.CopyTo(IO.Path.Combine(FInfo.Directory.FullName, "Failures/" & FInfo.Name & Now.ToString("MMddyyyyhhmmss")), True)
+                FInfo.CopyTo(IO.Path.Combine(FInfo.Directory.FullName, "Failures/" & FInfo.Name & Now.ToString("MMddyyyyHHmmss")), True)
                 FInfo.Delete()
             End If
             ' Unlike the product and vending imports, a failure here also clears the update flag.
