@@ -41,10 +41,10 @@ Partial Public Class LockdownService
               If (Not Directory.Exists(Path.Combine(_PriceListImport.FileName, "Archive"))) Then
                 IO.Directory.CreateDirectory(Path.Combine(FInfo.Directory.FullName, "Archive"))
               End If
-              ' The archive name is the full file name plus a MMddyyyyhhmmss stamp, giving
+              ' The archive name is the full file name plus a MMddyyyyHHmmss stamp, giving
               ' Products.csv03152024021530. Deleting the original stops the next cycle from
               ' importing it again.
-              FInfo.CopyTo(Path.Combine(FInfo.Directory.FullName, $"Archive/{FInfo.Name}{DateTime.Now.ToString("MMddyyyyhhmmss")}"), True)
+              FInfo.CopyTo(Path.Combine(FInfo.Directory.FullName, $"Archive/{FInfo.Name}{DateTime.Now.ToString("MMddyyyyHHmmss")}"), True)
               FInfo.Delete()
             End If
           End If
@@ -57,7 +57,7 @@ Partial Public Class LockdownService
         If (Not Directory.Exists(Path.Combine(_PriceListImport.FileName, "Failures"))) Then
           IO.Directory.CreateDirectory(Path.Combine(FInfo.Directory.FullName, "Failures"))
         End If
-        FInfo.CopyTo(Path.Combine(FInfo.Directory.FullName, $"Failures/{FInfo.Name}{DateTime.Now.ToString("MMddyyyyhhmmss")}"), True)
+        FInfo.CopyTo(Path.Combine(FInfo.Directory.FullName, $"Failures/{FInfo.Name}{DateTime.Now.ToString("MMddyyyyHHmmss")}"), True)
         FInfo.Delete()
       End If
       _ProductUpdate = False
