@@ -547,7 +547,7 @@ Partial Public Class LockdownService
                             End If
                             fiOrderFile.MoveTo(Path.Combine(dirArchive.FullName, Path.GetFileNameWithoutExtension(fiOrderFile.FullName) & "_" & Date.Now.ToString("yyyyMMdd_HHmmss") & fiOrderFile.Extension))
                         Catch ex2 As Exception
-                            EventLogEntry("WV Order Import could not move failed file to failure folder: " & ex.Message, EventLogType.Error)
+                            EventLogEntry("WV Order Import could not move failed file to failure folder: " & ex2.Message, EventLogType.Error)
                             'Do Nothing
                         End Try
                     End Try
@@ -592,7 +592,7 @@ Partial Public Class LockdownService
                             End If
                             fiFile.MoveTo(Path.Combine(dirArchive.FullName, Path.GetFileNameWithoutExtension(fiFile.FullName) & "_" & Date.Now.ToString("yyyyMMdd_HHmmss") & fiFile.Extension))
                         Catch ex2 As Exception
-                            EventLogEntry("Generic Billing Import could not move failed file to failure folder: " & ex.Message, EventLogType.Error)
+                            EventLogEntry("Generic Billing Import could not move failed file to failure folder: " & ex2.Message, EventLogType.Error)
                             'Do Nothing
                         End Try
                     End Try
@@ -630,7 +630,7 @@ Partial Public Class LockdownService
                                 ' logs it, and the file stays in the import folder to be retried.
                                 fiFile.MoveTo(Path.Combine(dirArchive.FullName, fiFile.Name))
                             Catch ex2 As Exception
-                                EventLogEntry("Deposit Interface could not move failed file to failure folder: " & ex.Message, EventLogType.Error)
+                                EventLogEntry("Deposit Interface could not move failed file to failure folder: " & ex2.Message, EventLogType.Error)
                             End Try
                         End Try
                     Next
@@ -726,7 +726,7 @@ Partial Public Class LockdownService
                         [Interface].Import(TFFileIOBase.FileLockParameters.Lock)
                         If fiFile.Exists Then
                             Try
-                                Dim dirArchive As New DirectoryInfo(Path.Combine(GlobalSettings.UserOptions.WVOrderImportFolder, "Archive"))
+                                Dim dirArchive As New DirectoryInfo(Path.Combine(GlobalSettings.UserOptions.WVCalrevelImportFolder, "Archive"))
                                 If Not dirArchive.Exists Then
                                     dirArchive.Create()
                                 End If
@@ -740,13 +740,13 @@ Partial Public Class LockdownService
                         EventLogEntry("WV Financial Interface Import Error: " & ex.Message, EventLogType.Error)
                         GlobalSettings.UserOptions.WVCommissaryImportError = ex.Message
                         Try
-                            Dim dirArchive As New DirectoryInfo(Path.Combine(GlobalSettings.UserOptions.WVOrderImportFolder, "Failures"))
+                            Dim dirArchive As New DirectoryInfo(Path.Combine(GlobalSettings.UserOptions.WVCalrevelImportFolder, "Failures"))
                             If Not dirArchive.Exists Then
                                 dirArchive.Create()
                             End If
                             fiFile.MoveTo(Path.Combine(dirArchive.FullName, Path.GetFileNameWithoutExtension(fiFile.FullName) & "_" & Date.Now.ToString("yyyyMMdd_HHmmss") & fiFile.Extension))
                         Catch ex2 As Exception
-                            EventLogEntry("WV Order Import could not move failed file to failure folder: " & ex.Message, EventLogType.Error)
+                            EventLogEntry("WV Order Import could not move failed file to failure folder: " & ex2.Message, EventLogType.Error)
                             'Do Nothing
                         End Try
                     End Try
@@ -823,18 +823,22 @@ Partial Public Class LockdownService
                                 End If
                                 ' The archived name puts Archive_ in front and a timestamp after
                                 ' the full name, so .csv is no longer the extension.
-                                fiFile.MoveTo(Path.Combine(dirList.FullName, "Archive/Archive_" & fiFile.Name & "_" & Date.Now.ToString("mmddyyhhMMss")))
+                                fiFile.MoveTo(Path.Combine(dirList.FullName, "Archive/Archive_" & fiFile.Name & "_" & Date.Now.ToString("MMddyyHHmmss")))
 
                             End If
                         End If
                     Catch ex As Exception
                         EventLogEntry("Money Order Import Error in file " & fiFile.FullName & vbCrLf & ex.Message, EventLogType.Error)
-                        If fiFile.Exists Then
-                            If Not Directory.Exists(Path.Combine(dirList.FullName, "Failures")) Then
-                                Directory.CreateDirectory(Path.Combine(dirList.FullName, "Failures"))
+                        Try
+                            If fiFile.Exists Then
+                                If Not Directory.Exists(Path.Combine(dirList.FullName, "Failures")) Then
+                                    Directory.CreateDirectory(Path.Combine(dirList.FullName, "Failures"))
+                                End If
+                                fiFile.MoveTo(Path.Combine(dirList.FullName, "Failures/" & fiFile.Name & Date.Now.ToString("MMddyyHHmmss")))
                             End If
-                            fiFile.MoveTo(Path.Combine(dirList.FullName, "Failures/" & fiFile.Name & Date.Now.ToString("mmddyyhhMMss")))
-                        End If
+                        Catch ex2 As Exception
+                            EventLogEntry("Money Order Import could not move failed file to failure folder: " & ex2.Message, EventLogType.Error)
+                        End Try
                     End Try
                 Next
 
@@ -889,20 +893,24 @@ Partial Public Class LockdownService
                                 If Not Directory.Exists(Path.Combine(GlobalSettings.UserOptions.ACHImportFolder, "Archive")) Then
                                     Directory.CreateDirectory(Path.Combine(GlobalSettings.UserOptions.ACHImportFolder, "Archive"))
                                 End If
-                                fiFile.MoveTo(Path.Combine(GlobalSettings.UserOptions.ACHImportFolder, "Archive", "Archive_" & fiFile.Name & "_" & Date.Now.ToString("mmddyyhhMMss")))
+                                fiFile.MoveTo(Path.Combine(GlobalSettings.UserOptions.ACHImportFolder, "Archive", "Archive_" & fiFile.Name & "_" & Date.Now.ToString("MMddyyHHmmss")))
                             End If
                         Catch ex As Exception
                             EventLogEntry("ACH Import Error in file " & fiFile.FullName & vbCrLf & ex.ToString, EventLogType.Error)
                             ' ACHImportError is appended to here, never replaced, so it collects
                             ' every failed file across passes.
                             GlobalSettings.UserOptions.ACHImportError &= fiFile.FullName & ":" & vbCrLf & ex.Message & vbCrLf
-                            If fiFile.Exists Then
-                                LogToLog4Net("Deleting: " & fiFile.FullName, EventLogType.Debug, Log4NetLog)
-                                If Not Directory.Exists(Path.Combine(GlobalSettings.UserOptions.ACHImportFolder, "Failures")) Then
-                                    Directory.CreateDirectory(Path.Combine(GlobalSettings.UserOptions.ACHImportFolder, "Failures"))
+                            Try
+                                If fiFile.Exists Then
+                                    LogToLog4Net("Deleting: " & fiFile.FullName, EventLogType.Debug, Log4NetLog)
+                                    If Not Directory.Exists(Path.Combine(GlobalSettings.UserOptions.ACHImportFolder, "Failures")) Then
+                                        Directory.CreateDirectory(Path.Combine(GlobalSettings.UserOptions.ACHImportFolder, "Failures"))
+                                    End If
+                                    fiFile.MoveTo(Path.Combine(GlobalSettings.UserOptions.ACHImportFolder, "Failures", fiFile.Name & Date.Now.ToString("MMddyyHHmmss")))
                                 End If
-                                fiFile.MoveTo(Path.Combine(GlobalSettings.UserOptions.ACHImportFolder, "Failures", fiFile.Name & Date.Now.ToString("mmddyyhhMMss")))
-                            End If
+                            Catch ex2 As Exception
+                                EventLogEntry("ACH Import could not move failed file to failure folder: " & ex2.Message, EventLogType.Error)
+                            End Try
                         End Try
 
                         dtEnd = Date.Now
@@ -949,18 +957,22 @@ Partial Public Class LockdownService
                                     If Not Directory.Exists(Path.Combine(GlobalSettings.UserOptions.ACHImportFolder, "Archive")) Then
                                         Directory.CreateDirectory(Path.Combine(GlobalSettings.UserOptions.ACHImportFolder, "Archive"))
                                     End If
-                                    fiFile.MoveTo(Path.Combine(GlobalSettings.UserOptions.ACHImportFolder, "Archive", "Archive_" & fiFile.Name & "_" & Date.Now.ToString("mmddyyhhMMss")))
+                                    fiFile.MoveTo(Path.Combine(GlobalSettings.UserOptions.ACHImportFolder, "Archive", "Archive_" & fiFile.Name & "_" & Date.Now.ToString("MMddyyHHmmss")))
                                 End If
                             Catch ex As Exception
                                 EventLogEntry("ACH Import Error in file " & fiFile.FullName & vbCrLf & ex.ToString, EventLogType.Error)
                                 GlobalSettings.UserOptions.ACHImportError &= fiFile.FullName & ":" & vbCrLf & ex.Message & vbCrLf
-                                If fiFile.Exists Then
-                                    LogToLog4Net("Deleting: " & fiFile.FullName, EventLogType.Debug, Log4NetLog)
-                                    If Not Directory.Exists(Path.Combine(GlobalSettings.UserOptions.ACHImportFolder, "Failures")) Then
-                                        Directory.CreateDirectory(Path.Combine(GlobalSettings.UserOptions.ACHImportFolder, "Failures"))
+                                Try
+                                    If fiFile.Exists Then
+                                        LogToLog4Net("Deleting: " & fiFile.FullName, EventLogType.Debug, Log4NetLog)
+                                        If Not Directory.Exists(Path.Combine(GlobalSettings.UserOptions.ACHImportFolder, "Failures")) Then
+                                            Directory.CreateDirectory(Path.Combine(GlobalSettings.UserOptions.ACHImportFolder, "Failures"))
+                                        End If
+                                        fiFile.MoveTo(Path.Combine(GlobalSettings.UserOptions.ACHImportFolder, "Failures", fiFile.Name & Date.Now.ToString("MMddyyHHmmss")))
                                     End If
-                                    fiFile.MoveTo(Path.Combine(GlobalSettings.UserOptions.ACHImportFolder, "Failures", fiFile.Name & Date.Now.ToString("mmddyyhhMMss")))
-                                End If
+                                Catch ex2 As Exception
+                                    EventLogEntry("ACH Import could not move failed file to failure folder: " & ex2.Message, EventLogType.Error)
+                                End Try
                             End Try
 
 
@@ -1082,7 +1094,7 @@ Partial Public Class LockdownService
                                 If Not Directory.Exists(Path.Combine(GlobalSettings.UserOptions.ACHImportFolder, "Failures")) Then
                                     Directory.CreateDirectory(Path.Combine(GlobalSettings.UserOptions.ACHImportFolder, "Failures"))
                                 End If
-                                fiFile.MoveTo(Path.Combine(GlobalSettings.UserOptions.ACHImportFolder, "Failures", fiFile.Name & Date.Now.ToString("mmddyyhhMMss")))
+                                fiFile.MoveTo(Path.Combine(GlobalSettings.UserOptions.ACHImportFolder, "Failures", fiFile.Name & Date.Now.ToString("MMddyyHHmmss")))
                             End If
                         End If
                     End Try
@@ -1189,7 +1201,7 @@ Partial Public Class LockdownService
                         End If
                         fi.MoveTo(Path.Combine(DirFailed.FullName, fi.Name & Date.Now.ToString("yyyyMMddhhmm")))
                     Catch ex3 As Exception
-                        EventLogEntry("Could not move file to failure folder: " & ex.ToString, EventLogType.Error)
+                        EventLogEntry("Could not move file to failure folder: " & ex3.ToString, EventLogType.Error)
                     End Try
                 End Try
             Next
@@ -1222,7 +1234,7 @@ Partial Public Class LockdownService
                         End If
                         fi.MoveTo(Path.Combine(DirFailed.FullName, fi.Name & Date.Now.ToString("yyyyMMddhhmm")))
                     Catch ex3 As Exception
-                        EventLogEntry("Could not move file to failure folder: " & ex.ToString, EventLogType.Error)
+                        EventLogEntry("Could not move file to failure folder: " & ex3.ToString, EventLogType.Error)
                     End Try
                     EventLogEntry("1st Source Reconcile Import Error(s) in file " & fi.FullName & vbCrLf & ex.ToString, EventLogType.Error)
                 End Try
@@ -1259,7 +1271,7 @@ Partial Public Class LockdownService
                         End If
                         fi.MoveTo(Path.Combine(DirFailed.FullName, fi.Name & Date.Now.ToString("yyyyMMddhhmm")))
                     Catch ex3 As Exception
-                        EventLogEntry("Could not move file to failure folder: " & ex.ToString, EventLogType.Error)
+                        EventLogEntry("Could not move file to failure folder: " & ex3.ToString, EventLogType.Error)
                     End Try
                 End Try
             Next

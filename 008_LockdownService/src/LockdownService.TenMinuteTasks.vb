@@ -729,7 +729,7 @@ Partial Public Class LockdownService
                             BillingFileTest.MoveTo(Path.Combine(failureDir.FullName, Path.GetFileNameWithoutExtension(BillingFileTest.FullName) & "_" & DateTime.Now.ToString("yyyyMMdd_HHmmss") & BillingFileTest.Extension))
 
                         Catch ex2 As Exception
-                            EventLogEntry("Bellanex Billing Import could not move failed file to failure folder: " & ex.Message, EventLogType.Error)
+                            EventLogEntry("Bellanex Billing Import could not move failed file to failure folder: " & ex2.Message, EventLogType.Error)
                         End Try
                     End Try
                 Next
