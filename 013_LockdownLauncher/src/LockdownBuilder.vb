@@ -215,6 +215,7 @@ Public Class LockdownBuilder
             _InstallPath = IO.Path.Combine(_StartupPath, "Install")
             _Building = True
             _BuildingFailed = False
+            _MissingFiles.Clear()
             ThreadPool.QueueUserWorkItem(Sub(a As Object) StartBuild())
             Do
                 Application.DoEvents()
@@ -258,9 +259,9 @@ Public Class LockdownBuilder
         For Each sourcePath As String In ListOfFiles
             Dim CopyFrom As String = Path.Combine(_InstallPath, sourcePath)
             Dim CopyTo As String = Path.Combine(FolderPath, sourcePath)
-            If IsFolder(CopyFrom) Then My.Computer.FileSystem.CopyDirectory(CopyFrom, CopyTo)
+            If IsFolder(CopyFrom) Then My.Computer.FileSystem.CopyDirectory(CopyFrom, CopyTo, True)
             If IsFile(CopyFrom) Then
-                File.Copy(CopyFrom, CopyTo)
+                File.Copy(CopyFrom, CopyTo, True)
                 RaiseEvent FileCopied()
             End If
         Next
@@ -346,7 +347,7 @@ Public Class LockdownBuilder
     Private Shared Function GetStreamAsByteArray(ByVal stream As System.IO.MemoryStream) As Byte()
 
         Dim streamLength As Integer = Convert.ToInt32(stream.Length)
-        Dim data() As Byte = New Byte(streamLength) {}
+        Dim data() As Byte = New Byte(streamLength - 1) {}
         ' Read the contents of the memory stream into the byte array
         stream.Read(data, 0, streamLength)
 

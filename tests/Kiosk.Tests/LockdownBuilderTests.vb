@@ -34,12 +34,23 @@ Public Class LockdownBuilderTests
     <Fact>
     Public Sub FirstRunCopyThatCannotCopyAFileFails()
         Dim root As String = NewStartupFolder()
-        ' A file already standing in the target cannot be copied over.
-        Directory.CreateDirectory(Path.Combine(root, "Lockdown10.0.0.0"))
-        File.WriteAllText(Path.Combine(root, "Lockdown10.0.0.0", "Lockdown.exe"), "older")
+        ' A file standing where the target folder goes leaves nowhere to copy to.
+        File.WriteAllText(Path.Combine(root, "Lockdown10.0.0.0"), "older")
 
         Dim ex As Exception = Assert.ThrowsAny(Of Exception)(Sub() LockdownBuilder.BuildLockdown(root))
         Assert.StartsWith("Error Copying Files.", ex.Message)
+        Directory.Delete(root, True)
+    End Sub
+
+    <Fact>
+    Public Sub FirstRunCopyReplacesAFileLeftInTheTargetByAnEarlierRun()
+        Dim root As String = NewStartupFolder()
+        Directory.CreateDirectory(Path.Combine(root, "Lockdown10.0.0.0"))
+        File.WriteAllText(Path.Combine(root, "Lockdown10.0.0.0", "Lockdown.exe"), "older")
+
+        LockdownBuilder.BuildLockdown(root)
+
+        Assert.Equal("the program", File.ReadAllText(Path.Combine(root, "Lockdown10.0.0.0", "Lockdown.exe")))
         Directory.Delete(root, True)
     End Sub
 
