@@ -8,7 +8,11 @@ Module Module1
     Public Sub Main()
         Dim ExCode As Integer = 0
         Try
-            Update()
+            Try
+                Update()
+            Catch ex As Exception
+                'Already logged by Update; continue with the launch.
+            End Try
             ExCode = LaunchLockdown()
         Catch ex As Exception
             Module1.EventLogEntry("Lockdown Launcher Error:  " & vbNewLine & ex.ToString, EventLogEntryType.Error)
