@@ -57,6 +57,10 @@ Public Class Form1
 #Region "Functions"
 
     Private Sub UserInteractionNeeded(ByVal InteractionType As InteractionTypeEnum, ByVal Message As String) Handles Me.InteractionRequired
+        If Me.InvokeRequired Then
+            Me.Invoke(New Action(Of InteractionTypeEnum, String)(AddressOf UserInteractionNeeded), InteractionType, Message)
+            Return
+        End If
         ' Flushes queued output into the text box first, so the error search below sees the latest
         ' setup output. It only sees the last MaxLength characters, though.
         UpdateTextBox()
@@ -255,6 +259,7 @@ Public Class Form1
 
                 ' Reassigning the WithEvents field moves the output handlers to the new process,
                 ' so SSMS output lands in the same console and log.
+                Proc.Dispose()
                 Proc = New Process
                 Dim Proc2ProcInfo As New ProcessStartInfo
                 Proc2ProcInfo.Verb = "runas"
@@ -270,10 +275,12 @@ Public Class Form1
                 Proc.BeginErrorReadLine()
                 Proc.PriorityClass = ProcessPriorityClass.High
                 Proc.WaitForExit()
+                Dim SSMSExitCode As Integer = Proc.ExitCode
+                Proc.Dispose()
 
                 ' Only the SSMS exit code is checked. Any nonzero value stops with a pointer to
                 ' its logs.
-                If Proc.ExitCode <> 0 Then
+                If SSMSExitCode <> 0 Then
                     RaiseEvent InteractionRequired(InteractionTypeEnum.InstallError, "SSMS install is not install correctly. See %TEMP%\SSMSSetup for logs")
                     Exit Sub
                 End If
@@ -526,7 +533,7 @@ Public Class Form1
             Dim TempStartString As String = "AN ERROR OCCURRED DURING THE SQL SERVER"
             ' Starts 500 characters before the marker to capture the lead-up. A marker at index
             ' 2000 gives StartPos 1500.
-            StartPos = Log.ToUpper.IndexOf(TempStartString) - 500
+            StartPos = Math.Max(0, Log.ToUpper.IndexOf(TempStartString) - 500)
             ErrorMsg = Log.Substring(StartPos)
             ' The span ends at the marker itself, so the marker text is not included.
             EndPos = Log.ToUpper.IndexOf(TempStartString)
@@ -615,7 +622,7 @@ Public Class Form1
         End Select
 
         '* Try to open the specific version registry key
-        Dim VersionRegKey As RegistryKey = VersionKey.OpenSubKey(VersionRootKey)
+        Using VersionRegKey As RegistryKey = VersionKey.OpenSubKey(VersionRootKey)
         '* If the key could not be opened, then that version of 
         '* .NET is not installed on the machine.  We can return 
         '* false immediately.
@@ -677,6 +684,7 @@ Public Class Form1
         Else
             Return FrameworkInstalled
         End If
+        End Using
 
     End Function
 
