@@ -73,8 +73,9 @@ Public Class LockdownUpdateService
 		Me._log.Info("Update Timer Tick: " & timUpdateTimer.Interval & " Processing Task: " & _ProcessingTask)
 		'if we have a request perform update
 		If _ProcessingTask = False Then
-			_ProcessingTask = True
 			Dim UpdateService As New Global.LockdownUpdateService.SoftwareUpdateService.SoftwareUpdateServiceClient("WSHttpBinding_ISoftwareUpdateService")
+			_ProcessingTask = True
+			Try
 			Dim opResp As SoftwareUpdateService.wsUpdateOperationCompleteReponse
 			Dim Init As New libLockdown.DatabaseInitializer
 			libLockdown.Globals.InitGlobalSettings()
@@ -198,6 +199,18 @@ Public Class LockdownUpdateService
 			Else
 				_ProcessingTask = False
 			End If
+			Finally
+				_ProcessingTask = False
+				Try
+					If UpdateService.State = System.ServiceModel.CommunicationState.Faulted Then
+						UpdateService.Abort()
+					Else
+						UpdateService.Close()
+					End If
+				Catch ex As Exception
+					UpdateService.Abort()
+				End Try
+			End Try
 		End If
 	End Sub
 

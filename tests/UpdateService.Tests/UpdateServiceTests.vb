@@ -127,4 +127,21 @@ Public Class UpdateServiceTests
         Assert.Empty(_Server.Service.Verified)
     End Sub
 
+    <Fact>
+    Public Sub ATickThatCannotReachTheDatabaseLeavesTheNextTickToStageThePackage()
+        MakePackage(New Dictionary(Of String, Byte()) From {{"Notes.txt", Text.Encoding.ASCII.GetBytes("release notes")}})
+        Dim Service As New Global.LockdownUpdateService.LockdownUpdateService
+        Service._log = New LogWrapper(Service.GetType)
+        Dim TimerTick As MethodInfo = Service.GetType.GetMethod("timUpdateTimer_tick", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Dim Config As String() = File.ReadAllLines(_ConfigFile)
+        ' No SQL Server answers on port 1.
+        File.WriteAllLines(_ConfigFile, Config.Select(Function(l, i) If(i = 3, "127.0.0.1,1", l)))
+        Assert.ThrowsAny(Of Exception)(Sub() TimerTick.Invoke(Service, {Nothing, EventArgs.Empty}))
+
+        File.WriteAllLines(_ConfigFile, Config)
+        TimerTick.Invoke(Service, {Nothing, EventArgs.Empty})
+
+        Assert.Equal("release notes", File.ReadAllText(Path.Combine(_Staged, "Notes.txt")))
+    End Sub
+
 End Class
