@@ -80,15 +80,17 @@ Public Class BookingLog
             WindowsEventLog("Error creating/opening log file: " + ex.ToString)
         End Try
         Try
+            SyncLock _Lock
             ' The writer is left unclosed, because closing it would close _LogFile. Flushing
             ' both pushes the line to disk.
             Dim l As New StreamWriter(_LogFile)
             Dim s As String
-            s = Date.Now.ToString("hh:mm:ss.fff") + " | " + source.ToString + ": " + message
+            s = Date.Now.ToString("HH:mm:ss.fff") + " | " + source.ToString + ": " + message
             Debug.WriteLine(s)
             l.WriteLine(s)
             l.Flush()
             _LogFile.Flush()
+            End SyncLock
         Catch ex As Exception
             WindowsEventLog("Error writing to log file: " + ex.Message)
         End Try
