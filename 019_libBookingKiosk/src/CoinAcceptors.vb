@@ -31,6 +31,7 @@ Public Class clCCTPelicanoCoinAcceptor
     ''' close throws. This closes the SerialPort the caller passed to Init.
     ''' </summary>
     Public Sub Close()
+        _MessageCheck.Stop()
         Try
             _SendRecive.close()
         Catch
@@ -55,8 +56,8 @@ Public Class clCCTPelicanoCoinAcceptor
     End Sub
 
     ''' <summary>
-    ''' Any exception ends Init silently; if it is thrown before _MessageCheck.Start, the silence
-    ''' check never runs.
+    ''' Any exception closes the port and goes on to the caller, so the acceptor is not taken as
+    ''' found.
     ''' </summary>
     Public Sub Init(ByRef ComPort As SerialPort, ByVal Enabled As Boolean)
         Try
@@ -80,6 +81,8 @@ Public Class clCCTPelicanoCoinAcceptor
             End If
             _MessageCheck.Start()
         Catch
+            Close()
+            Throw
         End Try
     End Sub
 
@@ -146,7 +149,7 @@ Public Class clCCTPelicanoCoinAcceptor
     Private Sub _SendRecive_HopperStopped() Handles _SendRecive.HopperStopped
         RaiseEvent HopperStopped()
     End Sub
-    Private Sub clCCTPelicanoCoinAcceptor_Stacked(ByVal Denomination As clCCTEagleData.CCTEagleCoins, ByVal EventCount As Integer, ByVal CoinNumber As Integer) Handles _SendRecive.Stacked
+    Private Sub clCCTPelicanoCoinAcceptor_Stacked(ByVal Denomination As clCCTPelicanoData.CCTPelicanoCoins, ByVal EventCount As Integer, ByVal CoinNumber As Integer) Handles _SendRecive.Stacked
         RaiseEvent Stacked(Denomination, EventCount, CoinNumber)
     End Sub
 
@@ -158,7 +161,7 @@ Public Class clCCTPelicanoCoinAcceptor
     ''' </summary>
     Private Sub MessageCheck_tick() Handles _MessageCheck.Elapsed
         _MessageCheck.Stop()
-        If (Date.Now - _SendRecive.LastMessage).Seconds > 5 Then
+        If (Date.Now - _SendRecive.LastMessage).TotalSeconds > 5 Then
             _CoinRunning = False
             RaiseEvent Failed()
         Else
@@ -195,6 +198,7 @@ Public Class clCCTEagleCoinAcceptor
     ''' close throws.
     ''' </summary>
     Public Sub Close()
+        _MessageCheck.Stop()
         Try
             _SendRecive.close()
         Catch
@@ -224,6 +228,8 @@ Public Class clCCTEagleCoinAcceptor
             Send(_DisableAll)
             _MessageCheck.Start()
         Catch
+            Close()
+            Throw
         End Try
     End Sub
 
@@ -279,7 +285,7 @@ Public Class clCCTEagleCoinAcceptor
 
     Private Sub MessageCheck_tick() Handles _MessageCheck.Elapsed
         _MessageCheck.Stop()
-        If (Date.Now - _SendRecive.LastMessage).Seconds > 5 Then
+        If (Date.Now - _SendRecive.LastMessage).TotalSeconds > 5 Then
             _CoinRunning = False
             RaiseEvent Failed()
         Else

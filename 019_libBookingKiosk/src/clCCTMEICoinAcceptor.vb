@@ -221,7 +221,7 @@ Public Class clCCTMEICoinAcceptor
     ''' Init has run.
     ''' </summary>
     Public Sub Close()
-
+        _MessageCheck.Stop()
         Try
             _SendRecive.close()
         Catch
@@ -304,9 +304,8 @@ Public Class clCCTMEICoinAcceptor
     End Sub
     Private Sub MessageCheck_tick() Handles _MessageCheck.Elapsed
         _MessageCheck.Stop()
-        ' Seconds is the 0 to 59 seconds part of the gap. The timer is restarted only on success,
-        ' so Failed fires once and checking stops.
-        If (DateTime.Now - _SendRecive.LastMessage).Seconds > 5 Then
+        ' The timer is restarted only on success, so Failed fires once and checking stops.
+        If (DateTime.Now - _SendRecive.LastMessage).TotalSeconds > 5 Then
             _CoinRunning = False
             RaiseEvent Failed()
         Else
