@@ -531,7 +531,11 @@ Public Class BookingKiosk
             _MDBehavior.HttpGetEnabled = True
             _MDBehavior.HttpGetUrl = baseAddress
             _CommunicationServ.Description.Behaviors.Add(_MDBehavior)
+            ' Mono's WCF leaves a transaction open on this thread; the settings read next would
+            ' join it, and its lock would stall every later save.
+            Dim Ambient As System.Transactions.Transaction = System.Transactions.Transaction.Current
             _CommunicationServ.Open()
+            System.Transactions.Transaction.Current = Ambient
 
             ' Acceptors are created last. Until then, remote Enable and Disable calls throw inside
             ' their try blocks and are logged.

@@ -49,9 +49,11 @@ Public Class Database
 
          Command.CommandType = CommandType.Text
          Command.CommandText = SQLStatement
+         Try
          result = Command.ExecuteNonQuery()
-
+         Finally
          Me.CloseConnection()
+         End Try
 
          Return result
 
@@ -68,7 +70,11 @@ Public Class Database
 
          Command.CommandType = CommandType.Text
          Command.CommandText = SQLStatement
-         Return Command.ExecuteScalar()
+         Try
+            Return Command.ExecuteScalar()
+         Finally
+            Me.CloseConnection()
+         End Try
 
       End SyncLock
 
@@ -83,8 +89,12 @@ Public Class Database
 
          Command.CommandType = CommandType.Text
          Command.CommandText = SQLStatement
-         Command.Parameters.AddRange(Parameters)
-         Return Command.ExecuteScalar()
+         Try
+            Command.Parameters.AddRange(Parameters)
+            Return Command.ExecuteScalar()
+         Finally
+            Me.CloseConnection()
+         End Try
 
       End SyncLock
 
@@ -121,6 +131,7 @@ Public Class Database
          If Not Reader Is Nothing Then
             If Not Reader.IsClosed Then Reader.Close()
          End If
+         Me.CloseConnection()
       End Try
 
       Return result
@@ -143,6 +154,7 @@ Public Class Database
          If Not Reader Is Nothing Then
             If Not Reader.IsClosed Then Reader.Close()
          End If
+         Me.CloseConnection()
       End Try
 
       Return result
