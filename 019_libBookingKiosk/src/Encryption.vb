@@ -21,7 +21,7 @@ Public Class Encryption
          Return Convert.ToBase64String(ms.ToArray)
 
       Catch ex As Exception
-         Return ex.Message
+         Return String.Empty
       End Try
 
    End Function
@@ -44,7 +44,7 @@ Public Class Encryption
          Return encoding.GetString(ms.ToArray)
 
       Catch ex As Exception
-         Return ex.Message
+         Return String.Empty
       End Try
 
    End Function
