@@ -13,6 +13,7 @@ Public Class MEIBillAcceptor
     Private _Enabled As Boolean = False
     Private _Log As BookingLog
     Private _resend As Boolean = False
+    Private _Disabled As Boolean = False
 
     Private Const MSG_ENQ As Byte = &H5
     Private Const MSG_STX As Byte = &H2
@@ -141,13 +142,15 @@ Public Class MEIBillAcceptor
 
     Private Sub PollTimerTick(ByVal sender As Object, ByVal e As System.Timers.ElapsedEventArgs)
         ' The timer is stopped for the whole exchange so a slow reply or a retry cannot overlap
-        ' the next Elapsed event. On an exception it stays stopped and Failed is raised.
+        ' the next Elapsed event. On an exception it stays stopped and Failed is raised unless
+        ' Disable has run.
         _PollTimer.Stop()
+        If _Disabled Then Exit Sub
         Try
             SendHostMessage()
-            _PollTimer.Start()
+            If Not _Disabled Then _PollTimer.Start()
         Catch ex As Exception
-            RaiseEvent Failed()
+            If Not _Disabled Then RaiseEvent Failed()
         End Try
     End Sub
 
@@ -169,18 +172,23 @@ Public Class MEIBillAcceptor
         ' The outgoing checksum is the XOR of bytes 1 to 5, from length through block 5, leaving
         ' out STX and ETX. It is recomputed on every send because the toggle bit and the blocks
         ' change between sends.
-        _HostMessage(7) = _HostMessage(1) Xor _HostMessage(2) Xor _HostMessage(3) Xor _HostMessage(4) Xor _HostMessage(5)
+        Dim Frame() As Byte = CType(_HostMessage.Clone(), Byte())
+        Frame(7) = Frame(1) Xor Frame(2) Xor Frame(3) Xor Frame(4) Xor Frame(5)
+        _HostMessage(7) = Frame(7)
         SerialPort.DiscardOutBuffer()
-        SerialPort.Write(_HostMessage, 0, _HostMessage.Length)
+        SerialPort.Write(Frame, 0, Frame.Length)
 
         _Log.AddEntry(BookingLog.LogSource.BillAcceptor, "host: " & HostMessage)
 
         'If we just sent a stack or return request we send the message again
         'with both request bits cleared.
-        If (_HostMessage(4) And MSG_TYPE_REQUEST) > 0 Then
+        If (Frame(4) And MSG_TYPE_REQUEST) > 0 Then
             _HostMessage(4) = _HostMessage(4) And (Not MARS_STACK_REQUEST)
             _HostMessage(4) = _HostMessage(4) And (Not MARS_RETURN_REQUEST)
-            SerialPort.Write(_HostMessage, 0, _HostMessage.Length)
+            Frame(4) = Frame(4) And (Not (MARS_STACK_REQUEST Or MARS_RETURN_REQUEST))
+            Frame(7) = Frame(1) Xor Frame(2) Xor Frame(3) Xor Frame(4) Xor Frame(5)
+            _HostMessage(7) = Frame(7)
+            SerialPort.Write(Frame, 0, Frame.Length)
             _Log.AddEntry(BookingLog.LogSource.BillAcceptor, "host: " & HostMessage)
         End If
 
@@ -334,7 +342,7 @@ Public Class MEIBillAcceptor
                         _PollTimer.Stop()
                         Try
                             SendHostMessage()
-                            If (_AcceptorMessage(3) And MARS_ESCROW_ENABLE) Then
+                            If AcceptorResponse.Status(MEIStatusDecoder.MEI_Status_Type.MARS_ESCROWED) Then
                                 _HostMessage(4) = _HostMessage(4) Or MARS_STACK_REQUEST
                                 SendHostMessage()
                             End If
@@ -512,6 +520,7 @@ Public Class MEIBillAcceptor
     Public Function Initialize(ByRef ComPort As SerialPort) As Boolean
         Initialize = False
         _ShutingDown = False
+        _Disabled = False
         Try
             SerialPort = ComPort
             _PollTimer.Interval = _PollInterval
@@ -549,6 +558,7 @@ Public Class MEIBillAcceptor
             GlobalSettings.Log.AddEntry(BookingLog.LogSource.BillAcceptor, "Disable")
             ' The timer stops before the port closes, so no poll starts on it afterwards. The port
             ' is closed even if logging or StopTakingCurrency throws.
+            _Disabled = True
             _PollTimer.Stop()
             StopTakingCurrency()
             SerialPort.Close()
