@@ -80,7 +80,7 @@ Public Class Database
 
    End Function
 
-   Private Function SQLScalar(ByVal SQLStatement As String, ByVal ParamArray Parameters() As SqlParameter) As Object
+   Public Function SQLScalar(ByVal SQLStatement As String, ByVal ParamArray Parameters() As SqlParameter) As Object
 
       SyncLock (_objLock)
 

@@ -38,6 +38,7 @@ Public Class Registry
         Dim Reader As IDataReader = Database.GetReader(SQLString)
         Dim IDValue As Integer
 
+        Try
         Do While Reader.Read()
             IDValue = GetIDForPriority(Reader("Priority"))
 
@@ -48,8 +49,10 @@ Public Class Registry
             End If
         Loop
 
-        Reader.Close()
-        Database.CloseConnection()
+        Finally
+            Reader.Close()
+            Database.CloseConnection()
+        End Try
 
         Return Nothing
     End Function
@@ -225,7 +228,9 @@ Public Class Registry
         End If
 
         If _CacheEnabled And Cache Then
-            If dctRegistryCache.ContainsKey(Trim(sName)) Then
+            If sPriorValue.Length > 0 Then
+                Me.ClearCacheItem(Trim(sName))
+            ElseIf dctRegistryCache.ContainsKey(Trim(sName)) Then
                 dctRegistryCache.Item(Trim(sName)) = Trim(sValue)
             Else
                 dctRegistryCache.Add(Trim(sName), Trim(sValue))
@@ -235,7 +240,19 @@ Public Class Registry
     End Function
 
     Public Function DeleteSettingDB(ByVal sName As String, ByVal SiteID As Long, ByVal StationID As Long, ByVal UserID As Long, ByVal bSiteWideSetting As Boolean, ByVal bAllUsersSetting As Boolean, ByVal Database As Database, Optional ByVal Cache As Boolean = True, Optional ByVal sPriorValue As String = "") As String
-        Dim DeleteQuery As String = "DELETE FROM Registry WHERE Name = '" & EscapeSQL(sName) & "'"
+        Dim DeletePriority As Priority = GetSettingPriorityDB(sName, Database)
+        Dim DeleteID As Long = 0
+        Select Case DeletePriority
+            Case Priority.Site
+                DeleteID = SiteID
+            Case Priority.Facility
+                DeleteID = Me._FacilityID
+            Case Priority.Station
+                If bSiteWideSetting = False Then DeleteID = StationID
+            Case Priority.User
+                If bAllUsersSetting = False Then DeleteID = UserID
+        End Select
+        Dim DeleteQuery As String = "DELETE FROM Registry WHERE Name = '" & EscapeSQL(sName) & "' AND Priority = " & CInt(DeletePriority) & " AND ID = " & DeleteID
 
         If sPriorValue.Length > 0 Then
             DeleteQuery = DeleteQuery & " AND Value = '" & EscapeSQL(sPriorValue) & "'"
@@ -243,8 +260,10 @@ Public Class Registry
 
         Database.SQLNonQuery(DeleteQuery)
 
-        DeleteQuery = "DELETE FROM RegPriorityAssignments WHERE Name = '" & EscapeSQL(sName) & "'"
-        Database.SQLNonQuery(DeleteQuery)
+        If Database.SQLScalar("SELECT COUNT(*) FROM Registry WHERE Name = @Name", New System.Data.SqlClient.SqlParameter("@Name", If(sName, String.Empty))) = 0 Then
+            DeleteQuery = "DELETE FROM RegPriorityAssignments WHERE Name = '" & EscapeSQL(sName) & "'"
+            Database.SQLNonQuery(DeleteQuery)
+        End If
         If Cache Then
             If dctRegistryCache.ContainsKey(Trim(sName)) Then
                 dctRegistryCache.Remove(Trim(sName))
