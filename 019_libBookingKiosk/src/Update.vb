@@ -106,8 +106,8 @@ Public Class Update
 
             Dim CommandLine As New Text.StringBuilder
             CommandLine.Append("/C sc config """ & Name & """ binpath= """ & UpdateExecutable.FullName & """")
-            CommandLine.Append(" && sc stop """ & Name & """")
-            CommandLine.Append(" && sc start """ & Name & """")
+            CommandLine.Append(" && net stop """ & Name & """")
+            CommandLine.Append(" && net start """ & Name & """")
             CommandLine.Append(" && exit")
 
             SCCommandLineInfo.Arguments = CommandLine.ToString
