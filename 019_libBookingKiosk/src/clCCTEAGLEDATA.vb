@@ -6,7 +6,7 @@ Imports System.Timers
 ''' raises Failed after repeated bad polls.
 ''' </summary>
 Public Class clCCTEagleData
-    Private _SendQueue As New Queue
+    Private _SendQueue As Queue = Queue.Synchronized(New Queue())
     Private _port As SerialPort
     Private _Buffer As New Queue
     Private WithEvents _Read As New Timers.Timer

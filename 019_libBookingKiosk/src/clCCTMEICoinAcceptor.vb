@@ -14,7 +14,7 @@ Public Class clCCTData
         TwentyFiveCent = 6
         HundredCent = 7
     End Enum
-    Private _SendQueue As New Queue()
+    Private _SendQueue As Queue = Queue.Synchronized(New Queue())
     Private _port As SerialPort
     Private _Buffer As New Queue
     Private WithEvents _Read As New Timers.Timer
@@ -247,6 +247,7 @@ Public Class clCCTMEICoinAcceptor
             Send(_DisableAll)
             _MessageCheck.Start()
         Catch
+            Throw
         End Try
     End Sub
     Public Property enabled() As Boolean

@@ -6,7 +6,7 @@ Imports System.Collections
 Public Class clCCTPelicanoData
 
 
-    Dim _SendQueue As New Queue
+    Dim _SendQueue As Queue = Queue.Synchronized(New Queue())
     Dim _port As SerialPort
     Dim _Buffer As New Queue
     WithEvents _Read As New Timers.Timer
