@@ -20,6 +20,7 @@ Public Class clCCTPelicanoData
     Private _enabled As Boolean = False
     Private _AcceptorStatus As AcceptorStatus
     Private _Frame As Byte()
+    Private ReadOnly _ReceiveLock As New Object
     Public ReadOnly Property LastMessage() As DateTime
         Get
             Return _LastMessage
@@ -105,11 +106,13 @@ Public Class clCCTPelicanoData
     End Function
     ''' <summary>
     ''' Runs on a thread-pool thread, since no SynchronizingObject is set, so Stacked, Failed,
-    ''' ReadTimeout and HopperStopped also reach handlers off the UI thread. The timer is off for
-    ''' the whole tick so ticks cannot overlap, and it runs again only where a called method sets
-    ''' _Read.Enabled back to True.
+    ''' ReadTimeout and HopperStopped also reach handlers off the UI thread. A tick that starts
+    ''' while another is still running returns at once, so ticks cannot overlap. The timer is
+    ''' turned off at the start of a tick and runs again where a called method or the error
+    ''' handler sets _Read.Enabled back to True.
     ''' </summary>
     Public Sub Receive() Handles _Read.Elapsed
+        If Not System.Threading.Monitor.TryEnter(_ReceiveLock) Then Return
         _Read.Enabled = False
         Dim Buffer(16) As Byte, length As Integer = 0, checksum As Integer = 0, Response As String = "", x As Integer = 4
 
@@ -137,6 +140,13 @@ Public Class clCCTPelicanoData
         Catch ex As Exception
             _Timeouts += 1
             _Log.AddEntry(BookingLog.LogSource.CoinAcceptor, ex.ToString)
+            If _Timeouts > 25 Then
+                RaiseEvent Failed()
+            Else
+                _Read.Enabled = True
+            End If
+        Finally
+            System.Threading.Monitor.Exit(_ReceiveLock)
         End Try
     End Sub
     ''' <summary>
@@ -204,11 +214,12 @@ Public Class clCCTPelicanoData
         End Try
         If x = 6 Then
             _Buffer.Clear()
-            If Buffer(2) = 2 And checksum Mod 256 = 0 Then
-            End If
             _Read.Enabled = True
-            Dim temp As New BitArray(New Byte() {Buffer(4)})
-            Return temp
+            If Buffer(2) = 2 And checksum Mod 256 = 0 And length = x Then
+                Dim temp As New BitArray(New Byte() {Buffer(4)})
+                Return temp
+            End If
+            Return New BitArray(0)
         Else
 
             ' After more than 25 consecutive failures polling stops for good and Failed is raised.
@@ -315,15 +326,13 @@ Public Class clCCTPelicanoData
 
         If x = 6 Then
             _Buffer.Clear()
-            If Buffer(2) = 2 And checksum Mod 256 = 0 Then
-
-            End If
             _Read.Enabled = True
-            If Buffer(4) = 1 Then
-                Return True
-            Else
-                Return False
+            If Buffer(2) = 2 And checksum Mod 256 = 0 And length = x Then
+                If Buffer(4) = 1 Then
+                    Return True
+                End If
             End If
+            Return False
         Else
 
             If _Timeouts > 25 Then
