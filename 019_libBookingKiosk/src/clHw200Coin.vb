@@ -20,6 +20,7 @@ Public Class clHw200Coin
     Dim _PollTimer As New System.Timers.Timer() 'check for and handle incomming data
     Dim _ShutDownTimer As New System.Timers.Timer() 'check for shutdown progress
     Dim _ShutDownCount As Integer = 0 'count durring shutdown
+    Dim _HandleSet As Integer = 0 'changes whenever the device handles are opened or closed
 
     ''' <summary>
     ''' Elapsed for System.Timers.Timer fires on pool threads, so ticks need this mutex to stay
@@ -257,6 +258,8 @@ Public Class clHw200Coin
                     0,
                     0)
 
+                _HandleSet += 1
+
                 ' Empties the input queue before polling starts, so an earlier queued report is
                 ' not taken for a reply.
                 MyHID.FlushQueue(ReadHandle)
@@ -463,8 +466,11 @@ Public Class clHw200Coin
                     ' attempt will find the device if it's still attached.
                     FileIOApiDeclarations.CloseHandle(WriteHandle)
                     FileIOApiDeclarations.CloseHandle(ReadHandle)
+                    FileIOApiDeclarations.CloseHandle(HIDHandle)
+                    _HandleSet += 1
 
                     MyDeviceDetected = False
+                    Exit Sub
 
                 End If
 
@@ -498,7 +504,7 @@ Public Class clHw200Coin
 
                 ' Start the asynchronous (nonblocking) read.
                 ' The function waits for incoming data or an error.
-                rirDelegate.BeginInvoke(ReadHandle, HIDHandle, WriteHandle, MyDeviceDetected, readBuffer, Response, AddressOf GetInputReportData, rirDelegate)
+                rirDelegate.BeginInvoke(ReadHandle, HIDHandle, WriteHandle, MyDeviceDetected, readBuffer, Response, AddressOf GetInputReportData, New Object() {rirDelegate, _HandleSet})
 
 
             End If
@@ -510,7 +516,7 @@ Public Class clHw200Coin
 
 
     ''' <summary>
-    ''' Runs on a thread-pool thread when the read finishes, outside _lock, so it can overlap the
+    ''' Runs on a thread-pool thread when the read finishes, mostly outside _lock, so it can overlap the
     ''' next poll tick. Stacked is raised on that thread, so a Windows Forms handler has to marshal
     ''' to the UI thread itself.
     ''' </summary>
@@ -521,13 +527,15 @@ Public Class clHw200Coin
             Dim result As Boolean
 
             ' Retrieve the data returned by EndInvoke.
-            Dim rirInvoker As ReadInputReportDelegate = CType(ar.AsyncState, ReadInputReportDelegate)
+            Dim state() As Object = CType(ar.AsyncState, Object())
+            Dim rirInvoker As ReadInputReportDelegate = CType(state(0), ReadInputReportDelegate)
+            Dim detected As Boolean
 
             result = Nothing
 
-            ' EndInvoke copies back the ByRef values of the read: MyDeviceDetected, readBuffer and
+            ' EndInvoke copies back the ByRef values of the read: the detected flag, readBuffer and
             ' result.
-            rirInvoker.EndInvoke(MyDeviceDetected, readBuffer, result, ar)
+            rirInvoker.EndInvoke(detected, readBuffer, result, ar)
 
             ' Find out if ReadFile completed.
             If ar.IsCompleted And result Then
@@ -588,10 +596,20 @@ Public Class clHw200Coin
             Else
                 ' Problem reading the report.
                 _Log.AddEntry(BookingLog.LogSource.CoinAcceptor, "Bad Receve")
-                FileIOApiDeclarations.CloseHandle(WriteHandle)
-                FileIOApiDeclarations.CloseHandle(ReadHandle)
+                _lock.WaitOne()
+                Try
+                    ' Handles opened or closed since this read started are left alone.
+                    If CInt(state(1)) = _HandleSet Then
+                        FileIOApiDeclarations.CloseHandle(WriteHandle)
+                        FileIOApiDeclarations.CloseHandle(ReadHandle)
+                        FileIOApiDeclarations.CloseHandle(HIDHandle)
+                        _HandleSet += 1
 
-                MyDeviceDetected = False
+                        MyDeviceDetected = False
+                    End If
+                Finally
+                    _lock.ReleaseMutex()
+                End Try
             End If
 
 
@@ -618,6 +636,7 @@ Public Class clHw200Coin
             ' The flag is set first so a poll tick already running does not restart the poll timer
             ' when it finishes.
             _ShutingDown = True
+            _lock.WaitOne()
             _PollTimer.Stop()
             While _ShutDownCount < 21
                 EnableCoinAcceptor = False
@@ -630,13 +649,14 @@ Public Class clHw200Coin
                 If HIDHandle <> 0 Then FileIOApiDeclarations.CloseHandle(HIDHandle)
                 If ReadHandle <> 0 Then FileIOApiDeclarations.CloseHandle(ReadHandle)
                 If WriteHandle <> 0 Then FileIOApiDeclarations.CloseHandle(WriteHandle)
+                _HandleSet += 1
                 MyDeviceManagement.StopReceivingDeviceNotifications(DeviceNotificationHandle)
                 _Running = False
             End If
 
-
+            _lock.ReleaseMutex()
         Catch ex As Exception
-
+            _lock.ReleaseMutex()
         End Try
 
     End Sub
@@ -715,6 +735,7 @@ Public Class clHw200Coin
     Public Sub close()
         Try
             _ShutDownTimer.Interval = 100
+            _ShutDownTimer.AutoReset = False
             AddHandler _ShutDownTimer.Elapsed, AddressOf Shutdown_Tick
             _ShutDownTimer.Enabled = True
         Catch ex As Exception
