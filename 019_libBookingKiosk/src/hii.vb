@@ -38,10 +38,18 @@ Public Class hii
 
         If retval = 0 Then
             retval = HII_InstallPaymentAcceptedProc(PaymentPointer)
-            retval = HII_OperatingMode(bDestNode, &H8E)
+            If retval = 0 Then
+                retval = HII_OperatingMode(bDestNode, &H8E)
+            End If
             ' Runs the disable sequence on the device, so a fresh open always leaves coin intake
             ' off.
-            Enabled = False
+            Try
+                Enabled = False
+            Catch
+                HII_OperatingMode(bDestNode, &HE)
+                HII_Close()
+                Throw
+            End Try
             HII_InstallPaymentRejectedProc(RejectPointer)
             HII_InstallFraudAttemptProc(FraudPointer)
             HII_InstallFlightDeckStatusProc(FlightDeckPointer)
