@@ -218,15 +218,23 @@ Public Module modHiiAccess
     ''' </summary>
     Public Declare Function HII_GetHIIFErrorText Lib "HiiF.dll" (ByVal uError As UInt32, ByVal lpString As String, ByVal nMaxCount As Integer) As Integer
  
-    Public Declare Function HII_SendNotification Lib "HiiF.dll" (ByRef pfnProc As HII_NotificationProc, ByVal lParam As String, ByVal lpvData As IntPtr, ByVal dwDataLen As UInt32) As Boolean
+    Public Declare Function HII_SendNotification Lib "HiiF.dll" (ByVal pfnProc As HII_NotificationProc, ByVal lParam As String, ByVal lpvData As IntPtr, ByVal dwDataLen As UInt32) As Boolean
 
     ' HII Polling Entry Points
  
     Public Declare Function HII_StartPolling Lib "HiiF.dll" (ByRef lpbNodes As Byte, ByVal uNumNodes As UInt32, ByVal bEnable As Boolean) As UInt32
  
-    Public Declare Function HII_StopPolling Lib "HiiF.dll" (ByVal void As Object) As UInt32
+    Private Declare Function HII_StopPollingNative Lib "HiiF.dll" Alias "HII_StopPolling" () As UInt32
+
+    Public Function HII_StopPolling(ByVal void As Object) As UInt32
+        Return HII_StopPollingNative()
+    End Function
  
-    Public Declare Function HII_ResetPollNodes Lib "HiiF.dll" (ByVal void As Object) As UInt32
+    Private Declare Function HII_ResetPollNodesNative Lib "HiiF.dll" Alias "HII_ResetPollNodes" () As UInt32
+
+    Public Function HII_ResetPollNodes(ByVal void As Object) As UInt32
+        Return HII_ResetPollNodesNative()
+    End Function
  
     ''' <summary>
     ''' A Boolean in a Declare is marshalled as a 4-byte Win32 BOOL. The same applies to the Boolean
@@ -234,7 +242,11 @@ Public Module modHiiAccess
     ''' </summary>
     Public Declare Function HII_EnablePolling Lib "HiiF.dll" (ByVal bEnable As Boolean) As UInt32
  
-    Public Declare Function HII_IsPollingEnabled Lib "HiiF.dll" (ByVal void As Object) As Boolean
+    Private Declare Function HII_IsPollingEnabledNative Lib "HiiF.dll" Alias "HII_IsPollingEnabled" () As Boolean
+
+    Public Function HII_IsPollingEnabled(ByVal void As Object) As Boolean
+        Return HII_IsPollingEnabledNative()
+    End Function
 
     ' HII Configuration Entry Points
  
@@ -256,10 +268,10 @@ Public Module modHiiAccess
     ''' next callback then crashes the process.
     ''' </summary>
     Public Delegate Sub HII_ConnectProc(ByVal bNode As Byte, ByVal dwProductCode As UInt32, ByVal dwEEPROMVersion As UInt32, ByVal dwSoftwareVersion As UInt32, ByVal dwFEMCode As UInt32, ByVal dwSerialNumber As UInt32, ByVal dwNumChannels As UInt32)
-    Public Declare Function HII_InstallConnectProc Lib "HiiF.dll" (ByRef pfnProc As HII_ConnectProc) As UInt32
+    Public Declare Function HII_InstallConnectProc Lib "HiiF.dll" (ByVal pfnProc As HII_ConnectProc) As UInt32
  
     Public Delegate Sub HII_DisconnectProc(ByVal bNode As Byte)
-    Public Declare Function HII_InstallDisconnectProc Lib "HiiF.dll" (ByRef pfnProc As HII_DisconnectProc) As UInt32
+    Public Declare Function HII_InstallDisconnectProc Lib "HiiF.dll" (ByVal pfnProc As HII_DisconnectProc) As UInt32
 
 #End Region
 #Region "Layer 2 Notifications"
@@ -270,7 +282,7 @@ Public Module modHiiAccess
  
     Public Delegate Sub HII_PollStatusProc(ByVal bNode As Byte, ByVal uStatus As UInt32)
  
-    Public Declare Function HII_InstallPollStatusProc Lib "HiiF.dll" (ByRef pfnProc As HII_PollStatusProc) As UInt32
+    Public Declare Function HII_InstallPollStatusProc Lib "HiiF.dll" (ByVal pfnProc As HII_PollStatusProc) As UInt32
 #End Region
 #Region "HII Send Command Entry Points"
 
