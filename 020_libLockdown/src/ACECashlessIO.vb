@@ -235,7 +235,7 @@ Public Class ACECashlessIO
     Public Sub Export()
 
         _Residents.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident)
-        _FileName = GlobalSettings.UserOptions.ACEExportPath() & "\ACEValidation" & Date.Now.ToString("ddMMyyyyhhmm") & ".txt"
+        _FileName = GlobalSettings.UserOptions.ACEExportPath() & "\ACEValidation" & Date.Now.ToString("ddMMyyyyHHmm") & ".txt"
 
         _FileContents.Append("ResidentID|LastName|FirstName|MiddleName")
 

@@ -32,9 +32,9 @@ Public Class TelmateProductCSVExport
     Else
       ExportFolder = GlobalSettings.UserOptions.TelmateCatalogCSVEXportFolder
     End If
-    ' "hh" is a 12-hour clock with no AM/PM, so 01:05 and 13:05 on the same day produce the same
-    ' name.
-    _FileName = IO.Path.Combine(ExportFolder, "Products" & Date.Now.ToString("MMddyyyyhhmm") & ".txt")
+    ' "HH" is a 24-hour clock, so 01:05 and 13:05 on the same day produce different
+    ' names.
+    _FileName = IO.Path.Combine(ExportFolder, "Products" & Date.Now.ToString("MMddyyyyHHmm") & ".txt")
 
     ' No file is written when there are no active products.
     If myList.Count > 0 Then

@@ -20,7 +20,7 @@ Public Class TelmateResidentBalanceCSVExport
     Else
       ExportFolder = GlobalSettings.UserOptions.TelmateBalanceCSVEXportFolder
     End If
-    _FileName = IO.Path.Combine(ExportFolder, "Balances" & Date.Now.ToString("MMddyyyyhhmm") & ".txt")
+    _FileName = IO.Path.Combine(ExportFolder, "Balances" & Date.Now.ToString("MMddyyyyHHmm") & ".txt")
 
     myList.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident)
 

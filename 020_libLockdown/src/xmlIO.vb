@@ -33,9 +33,9 @@ Public MustInherit Class TFXMLIO
 
     Public Overridable Sub BeforeExport()
         If String.IsNullOrEmpty(_FileName) Then
-            ' Default name built from the date and a 12-hour hour and minute. Assigning the field
+            ' Default name built from the date and a 24-hour hour and minute. Assigning the field
             ' directly leaves NamePart unchanged.
-            _FileName = GlobalSettings.UserOptions.DebtExportFolder & "\" & DateNow.ToString("yyyyMMdd_hhmm") & ".xml"
+            _FileName = GlobalSettings.UserOptions.DebtExportFolder & "\" & DateNow.ToString("yyyyMMdd_HHmm") & ".xml"
         End If
     End Sub
 
