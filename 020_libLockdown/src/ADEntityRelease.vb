@@ -134,9 +134,9 @@ Public Class EntityReleaseList
 
         End Select
 
-        ' This overload always passes True to DBSelectQuery, whatever ClearRecords is, unlike the
+        ' This overload passes ClearRecords to DBSelectQuery, like the
         ' one-value overload.
-        Database.DBSelectQuery(True, _ds, adapter)
+        Database.DBSelectQuery(ClearRecords, _ds, adapter)
 
     End Function
 

@@ -202,10 +202,10 @@ Public Class IVRCallList
         Select Case Type
             Case DBFindEnum.All
                 ' IDs above 0 match every saved row and skip unsaved rows with negative IDs.
-                db.DBSelectQuery(True, _ds, da, "IVRCallID", "0", clDatabase.SearchParameter.ParamTestEnum.GreaterThan)
+                db.DBSelectQuery(ClearRecords, _ds, da, "IVRCallID", "0", clDatabase.SearchParameter.ParamTestEnum.GreaterThan)
 
             Case DBFindEnum.ByID
-                db.DBSelectQuery(True, _ds, da, "IVRCallID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
+                db.DBSelectQuery(ClearRecords, _ds, da, "IVRCallID", Value, clDatabase.SearchParameter.ParamTestEnum.Equal)
 
         End Select
     End Function

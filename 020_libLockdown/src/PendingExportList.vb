@@ -81,7 +81,7 @@ Public Class PendingExportList
             Case Else
                 Throw New Exception("Unhandled multi parameter RestrictionOverride Query")
         End Select
-        sdb.DBSelectQuery(True, _ds, sda)
+        sdb.DBSelectQuery(ClearRecords, _ds, sda)
     End Function
 
 

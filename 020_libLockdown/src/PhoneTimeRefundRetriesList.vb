@@ -54,7 +54,7 @@ Public Class PhoneTimeRefundRetriesList
                 Throw New Exception("Unhandled multi parameter RestrictionOverride Query")
         End Select
 
-        db.DBSelectQuery(True, _ds, DataAdapter)
+        db.DBSelectQuery(ClearRecords, _ds, DataAdapter)
     End Function
 
     ''' <summary>
@@ -87,7 +87,7 @@ Public Class PhoneTimeRefundRetriesList
                 Throw New Exception("Unhandled multi parameter RestrictionOverride Query")
         End Select
 
-        db.DBSelectQuery(True, _ds, DataAdapter)
+        db.DBSelectQuery(ClearRecords, _ds, DataAdapter)
     End Function
 
     Public Enum FindEnum
