@@ -88,9 +88,9 @@ Public Class AbandonedAccountForfeitures
         _Document.ColumnWidth(10, 120)
 
         ' FileMode.Create replaces any existing file of that name.
-        Dim ABF As New FileStream(documentName, FileMode.Create)
-        _Document.Save(ABF)
-        ABF.Close()
+        Using ABF As New FileStream(documentName, FileMode.Create)
+            _Document.Save(ABF)
+        End Using
 
     End Sub
 

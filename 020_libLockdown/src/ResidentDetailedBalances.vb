@@ -39,9 +39,9 @@ Public Class ResidentDetailedBalances
         _Document.ColumnWidth(11, 91)
 
         ' FileMode.Create overwrites any existing file at documentName.
-        Dim DocumentStream = New System.IO.FileStream(documentName, System.IO.FileMode.Create)
-        _Document.Save(DocumentStream)
-        DocumentStream.Close()
+        Using DocumentStream = New System.IO.FileStream(documentName, System.IO.FileMode.Create)
+            _Document.Save(DocumentStream)
+        End Using
     End Sub
     ''' <summary>
     ''' The title is dated by EndDate only. It goes in column 1, not 0. The counter starts at 0, so

@@ -70,9 +70,9 @@ Public Class TransactionsByCategoryExport
         _Document.ColumnWidth(6, 91)
         _Document.ColumnWidth(7, 91)
 
-        Dim Output As FileStream = New FileStream(documentName, FileMode.Create)
-        _Document.Save(Output)
-        Output.Close()
+        Using Output As FileStream = New FileStream(documentName, FileMode.Create)
+            _Document.Save(Output)
+        End Using
 
     End Sub
 
@@ -241,9 +241,9 @@ Public Class VoidCheckListing
         _Document.ColumnWidth(11, 150)
 
 
-        Dim Output As FileStream = New FileStream(documentName, FileMode.Create)
-        _Document.Save(Output)
-        Output.Close()
+        Using Output As FileStream = New FileStream(documentName, FileMode.Create)
+            _Document.Save(Output)
+        End Using
     End Sub
 
 #End Region
