@@ -245,15 +245,16 @@ Public Class Account
 		'This gets the change after startdate (not overriding the *EndDate* with *Date.Now*)
 		iBalanceChange = clChanges.GetBalanceChangeByID(AccountID, IsDebitBalance)
 		' Start balance in cents, for example a current 5000 with 1200 of changes since gives
-		' 3800, sent to the query as 38.00.
+		' 3800, sent to the query as 38.00 (negated for a debit balance).
 		iDayChange = Balance - iBalanceChange
 		decDayHourMin = iDayChange / 100
-		prm(3) = New SqlClient.SqlParameter("@StartBalance", decDayHourMin)
+		prm(3) = New SqlClient.SqlParameter("@StartBalance", If(IsDebitBalance, -decDayHourMin, decDayHourMin))
 
 		' For every journal entry in the range, this computes the running balance up to that
-		' entry, then takes the largest.
+		' entry, then takes the largest on the account's side (the smallest credit-side value for
+		' a debit balance).
 		sSQL = _
-		  "SELECT MAX(t.Balance) " & _
+		  "SELECT " & If(IsDebitBalance, "MIN", "MAX") & "(t.Balance) " & _
 		  "FROM (" & _
 		  "SELECT (SELECT (@StartBalance + SUM(CRAmount) - SUM(DBAmount))" & _
 					"FROM Journal AS jprev " & _
@@ -271,8 +272,8 @@ Public Class Account
 			iMaxBal = Balance
 		Else
 			iMaxBal = CInt(DBToDouble(objScalar) * 100)
+			If IsDebitBalance Then iMaxBal *= -1
 		End If
-		If IsDebitBalance Then iMaxBal *= -1
 		' The result is never lower than the balance at StartDate.
 		If iMaxBal < iDayChange Then iMaxBal = CInt(iDayChange)
 
@@ -302,9 +303,9 @@ Public Class Account
 				Else
 					iDayChange = rdr("Changes") * -1
 				End If
-				' Each posting day maps to its net debit minus credit in cents; GROUP BY gives one
-				' row per day, so keys are never duplicated.
-				hshDayChanges.Add(DBToDate(rdr("DayPosted")), CInt(DBToDouble(rdr("Changes")) * 100))
+				' Each posting day maps to the amount in cents that undoes its change on this account's
+				' side; GROUP BY gives one row per day, so keys are never duplicated.
+				hshDayChanges.Add(DBToDate(rdr("DayPosted")), CInt(DBToDouble(rdr("Changes")) * 100) * If(IsDebitBalance, -1, 1))
 			Loop
 
 			' Walks back from today, adding each day's closing balance before undoing that day's
@@ -351,7 +352,7 @@ Public Class Account
 				Else
 					iDayChange = rdr("Changes") * -1
 				End If
-				hshDayChanges.Add(DBToDate(rdr("DayPosted")), CInt(DBToDouble(rdr("Changes")) * 100))
+				hshDayChanges.Add(DBToDate(rdr("DayPosted")), CInt(DBToDouble(rdr("Changes")) * 100) * If(IsDebitBalance, -1, 1))
 			Loop
 
 			Dim iCurDay As Date = Date.Today
