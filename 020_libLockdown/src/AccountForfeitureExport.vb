@@ -39,7 +39,7 @@ Public Class AccountForfeitureExport
             _FileContents.Append(Contact.HomeState & ";") 'state 
             _FileContents.Append(Contact.HomeZIP & ";") 'zip
         Else
-            _FileContents.Append(";;;;;;;")
+            _FileContents.Append(";;;;;;")
         End If
         _FileContents.Append(";") 'sex
         _FileContents.Append(";") 'race
