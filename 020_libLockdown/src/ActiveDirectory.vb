@@ -28,6 +28,10 @@ Public Class ActiveDirectory
         Dim _DirectoryEntry As DirectoryEntry
         Dim _DirectoryObject As Object
 
+        If String.IsNullOrEmpty(UserName) OrElse String.IsNullOrEmpty(Password) Then
+            Return False
+        End If
+
         Try
             _DirectoryEntry = New DirectoryEntry("LDAP://" & Domain, UserName, Password)
             ' Creating the entry does not contact the server. Reading NativeObject forces the
@@ -188,7 +192,7 @@ Public Class ActiveDirectory
             End If
 
 
-            Dim _DirectoryEntry As System.DirectoryServices.DirectoryEntry = _Result.GetDirectoryEntry()
+            Using _DirectoryEntry As System.DirectoryServices.DirectoryEntry = _Result.GetDirectoryEntry()
 
             If ReturnValue.Equals(ReturnType.DistinguishedName) Then
                 _ReturnValue = "LDAP://" & _DirectoryEntry.Properties("distinguishedName").Value
@@ -197,6 +201,7 @@ Public Class ActiveDirectory
             If ReturnValue.Equals(ReturnType.ObjectGUID) Then
                 _ReturnValue = _DirectoryEntry.Guid.ToString()
             End If
+            End Using
 
         Finally
             If _bindRoot IsNot Nothing Then
