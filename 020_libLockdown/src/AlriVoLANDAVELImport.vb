@@ -21,8 +21,6 @@ Public Class AlriVoLANDAVELImport
     Private _SplitChars2(2) As Char
     Sub New()
 
-        _Database.JoinConnection()
-
         _SplitChars(0) = " "c
         _SplitChars(1) = ":"c
         _SplitChars(2) = "-"c
@@ -54,6 +52,8 @@ Public Class AlriVoLANDAVELImport
         Dim ResidentNumber As Integer
         r = New FinancialEntityList
 
+        _Database.JoinConnection()
+        Try
         ' This count only sets the progress maximum.
         q = "SELECT COUNT(*) FROM [BOK Active Booking]"
         i = CInt(_Database.SQLScalar(q))
@@ -161,6 +161,9 @@ Public Class AlriVoLANDAVELImport
         Catch ex As Exception
             Globals.GlobalSettings.Database.RollbackTransaction()
             Throw
+        End Try
+        Finally
+            _Database.CloseConnection()
         End Try
 
     End Sub
