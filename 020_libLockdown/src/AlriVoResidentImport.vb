@@ -162,9 +162,9 @@ Public Class AlriVoResidentImport
             If IsDate(fromline.BookinDate) Then lf.BookInDate = CDate(fromline.BookinDate)
             If IsDate(fromline.DateofBirth) Then lf.Birthday = CDate(fromline.DateofBirth)
 
-            ' CInt rounds halves to even, so "2.5" becomes 2 and "3.5" becomes 4. Values beyond
-            ' the Integer range throw.
-            i = CInt(fromline.Balance)
+            ' The balance is converted to cents, as for the debt bill below, so "12.50" becomes
+            ' 1250. Values beyond the Integer range throw.
+            i = CInt(CDec(fromline.Balance) * 100)
 
             If lf.IsNew Then
                 If Not _BalanceIsDebt Then

@@ -3,7 +3,7 @@ Imports System.IO
 ''' <summary>
 ''' File formats of libLockdown as the program runs them against a site database opened the way the
 ''' program opens it (config.ini, login sites, the site's tables), on the SQL Server stand-in: the
-''' resident conversion the admin options screen imports, the card company's ACH file the service
+''' resident conversions the admin options screen imports, the card company's ACH file the service
 ''' imports, and the resident roster the daily maintenance exports for the phone vendor.
 ''' </summary>
 Public Class ImportExportTests
@@ -96,6 +96,23 @@ Public Class ImportExportTests
         Assert.Equal(1, Residents.Count)
         Assert.Equal({"DOE", "JANE"}, {Residents(0).LastName.Trim, Residents(0).FirstName.Trim})
         Assert.Equal(0L, CLng(Residents(0).GetPrimaryAccountBalance))
+    End Sub
+
+    <Fact>
+    Public Sub AlriVoConversionOpensAResidentWithTheCentsOfItsBalance()
+        Dim FileName As String = Path.Combine(_Folder, "alrivo.txt")
+        File.WriteAllLines(FileName, {
+            "ID;Last;First;Middle;Suffix;Race;Sex;Born;Booked;Block;Cell;Balance",
+            "AV100;STONE;AMY;;;W;F;19800101;20260105;B;12;12.50"})
+
+        Dim Conversion As New AlriVoResidentImport
+        Conversion.FileName = FileName
+        Conversion.Import()
+
+        Dim Residents As New FinancialEntityList
+        Residents.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, "AV100")
+        Assert.Equal(1, Residents.Count)
+        Assert.Equal(1250L, CLng(Residents(0).GetPrimaryAccountBalance))
     End Sub
 
     <Fact>
