@@ -105,7 +105,7 @@ Public Class AlvoZaMoneyOrderDepositIO
     Private Function ParseTFKioskTransLine(ByVal Line As String, ByVal LineNumber As Integer) As ImportLine
         Dim strLine() As String = Line.Split(";")
 
-        If strLine.GetUpperBound(0) < 2 Then
+        If strLine.GetUpperBound(0) < 3 Then
             Return Nothing
         End If
 
@@ -122,7 +122,7 @@ Public Class AlvoZaMoneyOrderDepositIO
         Dim RemoteTransID As String
         Dim InmateID As String
         Dim MoneyOrderNumber As String
-        Dim Amount As Integer
+        Dim Amount As String
     End Structure
 
     Public Enum TFMoneyOrderLineFormat
