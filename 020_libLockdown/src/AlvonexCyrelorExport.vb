@@ -123,8 +123,9 @@ Public Class AlvonexCyrelorExport
             Location = CType(Location, String).PadRight(19, " "c)
             Dim Balance As Integer = CurrentResident.GetTotalBalance
             ' The balance is in cents, written with two decimals and no grouping, then
-            ' zero-padded. For example, 12345 gives 0000123.45.
-            Dim BalanceString As String = FormatNumber(Balance / 100, 2, TriState.True, TriState.False, TriState.False).PadLeft(10, "0"c)
+            ' zero-padded. For example, 12345 gives 0000123.45, and -12345 gives -000123.45.
+            Dim BalanceString As String = FormatNumber(Math.Abs(Balance / 100), 2, TriState.True, TriState.False, TriState.False).PadLeft(If(Balance < 0, 9, 10), "0"c)
+            If Balance < 0 Then BalanceString = "-" & BalanceString
 
             If CurrentResident.ResidentIDString.Length > 9 Then Throw New ArgumentException("Resident ID is longer than the allowed fixed length: " & ResidentID)
             FileContents.Append(ResidentID.Substring(0, 9))
@@ -176,8 +177,8 @@ Public Class AlvonexCyrelorExport
                     FileContents.Append(vbCrLf)
                 End If
 
-                ' In a custom format string, "/" becomes the current culture's date separator.
-                Dim ShippedDateString As String = CurrentOrder.DateFinalized.ToString("MM/dd/yyyy")
+                ' The invariant culture keeps "/" as the date separator under any station culture.
+                Dim ShippedDateString As String = CurrentOrder.DateFinalized.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture)
                 Dim ResidentID As String = CurrentResident.ResidentIDString.PadLeft(9, "0")
                 Dim ItemNumber As String = CurrentOrder.ProductOrderCode.PadLeft(4, "0"c)
                 Dim UnitQuantity As String = CType(CurrentOrder.QtyShipped, String).PadLeft(3, " "c)
