@@ -186,7 +186,6 @@ Public Class AutoACHSettlements
                         ''FROM Entity Owns FromBankAccount -- not necessary but probably should check settlement based on bankAccounts
                         If EntityList.Find(Entity.EntityID) Is Nothing AndAlso Entities.Find(Entity.EntityID) Is Nothing Then
 
-                            Entities.DBFind(False, FinancialEntityList.DBFindEnum.EntityID, Entity.EntityID)
                             ''there is no settlement right now. This might be done twice.
                             accts = New AccountList
                             accts = Entity.GetAllResidentSavingsAccounts(False)
@@ -216,6 +215,7 @@ Public Class AutoACHSettlements
                             If BalanceArray(0) > 0 OrElse BalanceArray(1) > 0 OrElse BalanceArray(2) > 0 Then
                                 ' An entity without a positive slot gets no dctBalances entry.
                                 dctBalances.Add(Entity.EntityID, BalanceArray)
+                                Entities.DBFind(False, FinancialEntityList.DBFindEnum.EntityID, Entity.EntityID)
                             End If
                         Else
                             ''There is a settlement now you need to find it.
@@ -252,7 +252,7 @@ Public Class AutoACHSettlements
 
     ''' <summary>
     ''' Appends one "date|slot|activity" string per day to Balances, after its three numeric slots.
-    ''' The days run from the day after LastACHDate's date through EndDate's date, oldest first.
+    ''' The days run from LastACHDate's date through EndDate's date, oldest first.
     ''' Each holds that day's net change in cents, signed so that a rise in the account's normal
     ''' balance is positive.
     ''' </summary>
@@ -269,11 +269,11 @@ Public Class AutoACHSettlements
             Dim acctBalanceList As New ArrayList
             Dim TotalActivity As Integer = 0
             Dim FilterString As String, Activity As Integer
-            ' currentStartDate is always midnight, so the day holding LastACHDate is never
-            ' included. With LastACHDate on the 3rd and EndDate on the 5th, only the 5th and the
-            ' 4th are read.
-            While currentStartDate > LastACHDate
-                FilterString = String.Format("AccountID = {0} AND (DatePosted >= '{1}' AND DatePosted < '{2}')", Acct.AccountID, currentStartDate, currentEndDate)
+            ' The day holding LastACHDate is read from LastACHDate on. With LastACHDate on the
+            ' 3rd and EndDate on the 5th, the 5th, the 4th and the 3rd are read.
+            ' The day holding EndDate is read only up to EndDate, where the next run starts.
+            While currentEndDate > LastACHDate
+                FilterString = String.Format("AccountID = {0} AND (DatePosted >= '{1}' AND DatePosted < '{2}')", Acct.AccountID, If(currentStartDate > LastACHDate, currentStartDate, LastACHDate), If(currentEndDate > EndDate, EndDate, currentEndDate))
                 JournalEntries.ActivateFilter(FilterString, String.Empty, DataViewRowState.CurrentRows)
                 Activity = 0
                 If JournalEntries.Count > 0 Then
@@ -437,7 +437,7 @@ Public Class AutoACHSettlements
                                         If KeyDateTime.Contains(processDateD) = True Then
                                             If createSettlementForEntity = True Then
                                                 ''Making sure that I can skip things that don't need process
-                                                If dctSaveMessageWithDate.Item(processDateD).Contains(String.Format(" {0}", entity.EntityID)) = False Then
+                                                If ("," & dctSaveMessageWithDate.Item(processDateD) & ",").Contains(String.Format(" {0},", entity.EntityID)) = False Then
                                                     If dctSaveMessageWithDate.Item(processDateD).Length > 0 Then
                                                         dctSaveMessageWithDate.Item(processDateD) &= String.Format(", {0}", entity.EntityID)
                                                     Else
@@ -456,7 +456,7 @@ Public Class AutoACHSettlements
                                         End If
                                     End If
 
-                                    BalanceArray(processAcct) = processAmtLng
+                                    BalanceArray(processAcct) = processAmtLng / 100
 
                                     processDate = processDateD
                                 Next i
