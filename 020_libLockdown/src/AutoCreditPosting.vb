@@ -56,10 +56,10 @@ Public Class AutoCreditPosting
                                     Log.Debug(String.Format("Credits already posted for {0}", _User))
                                 Else
 
-                                    ' Rebuilds today's post time through text. A setting of 14:30
-                                    ' becomes "02:30 PM" on today's date. Seconds are dropped, and
-                                    ' the parse uses the current culture.
-                                    _AutoPostTime = DateTime.Parse(String.Format("{0} {1}", DateToday.ToShortDateString, GlobalSettings.UserOptions.AutoCreditPostingTime.ToString("hh:mm tt")))
+                                    ' Builds today's post time from the setting's hour and minute.
+                                    ' A setting of 14:30 becomes 14:30 on today's date. Seconds are
+                                    ' dropped.
+                                    _AutoPostTime = DateToday().Date.AddHours(GlobalSettings.UserOptions.AutoCreditPostingTime.Hour).AddMinutes(GlobalSettings.UserOptions.AutoCreditPostingTime.Minute)
 
                                     If DateNow() >= _AutoPostTime Then
                                         Log.Debug("Credits have not been run for today, continuing on.")
