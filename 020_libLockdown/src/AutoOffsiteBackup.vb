@@ -311,7 +311,7 @@ Public Class AutoOffsiteBackup
                 Try
                     transferService.CreateAdminNotificationFromLockdown("Failure to upload Lockdown backup exceeded failure threshold for " & GlobalSettings.UserOptions.CreditCardSiteCode)
                 Catch exc As Exception
-                    EventLogEntry(Me.GetType, "Failed to create Admin Notification: " & ex.Message, EventLogType.Error)
+                    EventLogEntry(Me.GetType, "Failed to create Admin Notification: " & exc.Message, EventLogType.Error)
                 End Try
             End If
             EventLogEntry(Me.GetType, "AutoOffsiteBackupID: (" & AutoOffsiteBackupID.ToString & ") " & ex.Message, EventLogType.Error)
