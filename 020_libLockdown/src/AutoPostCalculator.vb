@@ -48,6 +48,8 @@ Public Class AutoPostCalculator
                 Else
                     IsValidForPost = True
                 End If
+            Else
+                IsValidForPost = True
             End If
         End If
 
