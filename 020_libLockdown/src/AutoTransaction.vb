@@ -338,7 +338,7 @@ Public Class AutoTransaction
             Dim NextDueInstallment As AutoTransactionInstallment
             If IsActive Then
                 For Each Installment As AutoTransactionInstallment In GetInstallmentSchedule()
-                    If DateNow() > Installment.DueDate Then
+                    If DateNow() > Installment.DueDate AndAlso Not Installment.IsProcessed Then
                         NextDueInstallment = Installment
                         Exit For
                     End If
@@ -477,7 +477,7 @@ Public Class AutoTransaction
     Public Function ValidateWaiveAmount(ByVal Amount As Integer, ByRef Message As String) As Boolean
         Dim ValidatedAmount As Boolean = True
 
-        If Amount = 0 Then
+        If Amount <= 0 Then
             Message = "Waive amount must be greater than zero" & vbNewLine
             ValidatedAmount = False
         Else
@@ -999,7 +999,7 @@ Public Class AutoTransaction
                     End If
 
                     ' Daily schedules end with the installment that falls on DateEnd.
-                    If Installment.DueDate = DateEnd Then
+                    If Installment.DueDate >= DateEnd Then
                         Installment.IsFinal = True
                     Else
                         Installment.IsFinal = False
