@@ -264,6 +264,7 @@ Public Class AutoTransactionList
         For Each thisRow In _table.Rows
             If thisRow.AutoTransactionID = value.AutoTransactionID Then
                 _table.Rows.Remove(thisRow)
+                Remove = True
                 Exit For
             End If
         Next thisRow
