@@ -15,6 +15,7 @@ Public Class BRANETIA
         Dim oResult() As InmateEntity
 
         szEndpoint = Endpoint
+        oOIS.Url = szEndpoint
         szFetchXML = FetchXML
         oResult = oOIS.GetAllInmates(szFetchXML, szEndpoint)
         EventLogEntry(Me.GetType, "InmateCount: " & oResult.Length, EventLogType.Information)
