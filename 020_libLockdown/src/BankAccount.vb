@@ -335,9 +335,9 @@ Public Class BankAccount
         Dim totalIntWithEntityBalance As Integer
         Dim LeftoverPayments As Integer
         'Here we want to disburse the interest for a bank account
+        If Not GlobalSettings.AccountCache Is Nothing Then Throw New ApplicationException("AccountCache Concurrency problem.")
         Try
             'Do some setup of global variables to improve speed when doing a lot of other operations
-            If Not GlobalSettings.AccountCache Is Nothing Then Throw New ApplicationException("AccountCache Concurrency problem.")
             Dim al As New AccountList
             al.DBFind(True, AccountList.DBFindEnum.All, 0)
             GlobalSettings.AccountCache = al
@@ -461,6 +461,7 @@ Public Class BankAccount
                 'We have leftover cents for the donation fund.
                 If donationAmount > 0 Then
                     Dim donationfund As FinancialEntity = GlobalSettings.SiteFunds.Find(Me.InterestDonationFundID)
+                    If donationfund Is Nothing Then Throw New Exception("No Interest donation fund specified on the bank account.")
                     ' If the donation fund is the interest fund, the leftover is simply left
                     ' where it is.
                     If donationfund.EntityID <> interestFund.EntityID Then 'Transfer from the interest fund to the donation fund -- do not do if same

@@ -62,4 +62,17 @@ Public Class BankingTests
         Assert.Equal(2500, Fund.GetTotalBalance(OpenSite.Bank.BankAccountID))
     End Sub
 
+    <Fact>
+    Public Sub AnInterestDistributionRefusedWhileAnotherHoldsTheAccountCacheLeavesThatCache()
+        ' Another distribution (or a debt transfer) is running on its account cache.
+        Dim Running As New AccountList
+        Globals.GlobalSettings.AccountCache = Running
+        Try
+            Assert.Throws(Of ApplicationException)(Function() OpenSite.Bank.InterestDistribution(100, "", "Interest Distribution", ""))
+            Assert.Same(Running, Globals.GlobalSettings.AccountCache)
+        Finally
+            Globals.GlobalSettings.AccountCache = Nothing
+        End Try
+    End Sub
+
 End Class
