@@ -279,9 +279,10 @@ Public Class BankAccountList
         For Each dr As clDatabase.dsBankAccounts.BankAccountsRow In _table.Rows
             If dr.BankAccountID = value.BankAccountID Then
                 _table.Rows.Remove(dr)
-                Exit For
+                Return True
             End If
         Next
+        Return False
     End Function
 #End Region
 
