@@ -81,7 +81,7 @@ Public Class BloodhoundInterface
                 Resident.Location2 = Parseline.Location2.Trim AndAlso
                 Resident.Location3 = Parseline.Location3.Trim AndAlso
                 (Parseline.Location4 Is Nothing OrElse Resident.Location4 = Parseline.Location4.Trim) AndAlso
-                Resident.Birthday = CDate(Parseline.DateofBirth) AndAlso
+                (Not IsDate(Parseline.DateofBirth) OrElse Resident.Birthday = CDate(Parseline.DateofBirth)) AndAlso
                 Resident.IsActive Then
                 EqualResidents = True
             End If
@@ -161,12 +161,15 @@ Public Class BloodhoundInterface
             End If
             ThisResident.ResidentIDString = ParseLine.InmateID.Trim
             ThisResident.BookingID = ParseLine.InternalBookingID.Trim
-            ' A failed parse leaves 1900-01-01 as text, which passes IsDate and is stored.
+            ' A failed booking date parse leaves 1900-01-01 as text, which passes IsDate and is
+            ' stored; a failed birth date parse leaves it empty, and only a new resident gets 1900-01-01.
             If IsDate(ParseLine.BookinDate) Then
                 ThisResident.BookInDate = CDate(ParseLine.BookinDate)
             End If
             If IsDate(ParseLine.DateofBirth) Then
                 ThisResident.Birthday = CDate(ParseLine.DateofBirth)
+            ElseIf ThisResident.IsNew Then
+                ThisResident.Birthday = New DateTime(1900, 1, 1)
             End If
             HouseHoldCount = 0
             If ThisResident.IsNew Then
@@ -238,10 +241,10 @@ Public Class BloodhoundInterface
 
         Try
             ' Parsed as MMddyyyy, then kept as text in the current culture's format; a parse
-            ' failure leaves 1900-01-01.
+            ' failure leaves the birth date empty.
             ThisLine.DateofBirth = DateTime.ParseExact(Parts(BloodhoundResidentFormat.DateofBirth).Trim(Chr(34)), "MMddyyyy", System.Globalization.DateTimeFormatInfo.InvariantInfo)
         Catch ex As Exception
-            ThisLine.DateofBirth = New DateTime(1900, 1, 1)
+            ThisLine.DateofBirth = ""
         End Try
         Try
             ThisLine.BookinDate = DateTime.ParseExact(Parts(BloodhoundResidentFormat.BookinDate).Trim(Chr(34)), "MMddyyyy", System.Globalization.DateTimeFormatInfo.InvariantInfo)
