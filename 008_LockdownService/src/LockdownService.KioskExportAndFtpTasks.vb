@@ -133,7 +133,7 @@ Partial Public Class LockdownService
                                 If Not IO.Directory.Exists(IO.Path.Combine(diCredits.FullName, "Archive")) Then IO.Directory.CreateDirectory(IO.Path.Combine(diCredits.FullName, "Archive"))
                                 ' Copy with overwrite and then delete, so an archive file of the
                                 ' same name is replaced instead of failing the move.
-                                creditimportfile.CopyTo(IO.Path.Combine(diCredits.FullName, "Archive/" & creditimportfile.Name & Date.Now.ToString("MMddyyyyhhmmss")), True)
+                                creditimportfile.CopyTo(IO.Path.Combine(diCredits.FullName, "Archive/" & creditimportfile.Name & Date.Now.ToString("MMddyyyyHHmmss")), True)
                                 creditimportfile.Delete()
                             End If
 

@@ -67,7 +67,7 @@ Partial Public Class LockdownService
                                     ' name, extension included, so "tran.txt" becomes "tran.txt"
                                     ' followed by 14 digits. Overwrite is allowed, so a name
                                     ' collision replaces the earlier archive copy.
-                                    f.CopyTo(IO.Path.Combine(SelrolorInfo.FullName, "Archive/" & f.Name & DateTime.Now.ToString("MMddyyyyhhmmss")), True)
+                                    f.CopyTo(IO.Path.Combine(SelrolorInfo.FullName, "Archive/" & f.Name & DateTime.Now.ToString("MMddyyyyHHmmss")), True)
                                     ' The file is deleted only after the copy succeeds. If the
                                     ' copy throws, the catch moves the file to Failures instead.
                                     f.Delete()

@@ -61,7 +61,7 @@ Public Class BondingImport
                                 ' included, so "bond.csv" is archived as "bond.csv" plus 14
                                 ' digits. Overwrite is on, so a second copy in the same second
                                 ' replaces the first.
-                                file.CopyTo(IO.Path.Combine(importdir.FullName, "Archive/" & file.Name & System.DateTime.Now.ToString("MMddyyyyhhmmss")), True)
+                                file.CopyTo(IO.Path.Combine(importdir.FullName, "Archive/" & file.Name & System.DateTime.Now.ToString("MMddyyyyHHmmss")), True)
                                 ' The source is deleted only after the archive copy succeeds,
                                 ' so a failed copy sends the file to Failures instead.
                                 file.Delete()

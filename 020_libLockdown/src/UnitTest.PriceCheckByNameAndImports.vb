@@ -190,9 +190,9 @@ Partial Public Class UnitTest
                     ' success, lets archive the file
                     If Not System.IO.Directory.Exists(sArchivePath) Then System.IO.Directory.CreateDirectory(sArchivePath)
                     ' Copy then delete works as a move that overwrites. The timestamp goes after
-                    ' the full name, extension included, as 14 digits in MMddyyyyhhmmss order. Two
+                    ' the full name, extension included, as 14 digits in MMddyyyyHHmmss order. Two
                     ' runs in the same second overwrite each other's archive copy.
-                    oFileInfo.CopyTo(System.IO.Path.Combine(sArchivePath, oFileInfo.Name & DateNow.ToString("MMddyyyyhhmmss")), True)
+                    oFileInfo.CopyTo(System.IO.Path.Combine(sArchivePath, oFileInfo.Name & DateNow.ToString("MMddyyyyHHmmss")), True)
                     oFileInfo.Delete()
                 End If
 
@@ -204,7 +204,7 @@ Partial Public Class UnitTest
             oFileInfo = New System.IO.FileInfo(oProductImport.FileName)
             If (oFileInfo.Exists) Then
                 If Not System.IO.Directory.Exists(sErrorPath) Then System.IO.Directory.CreateDirectory(sErrorPath)
-                oFileInfo.CopyTo(System.IO.Path.Combine(sErrorPath, oFileInfo.Name & DateNow.ToString("MMddyyyyhhmmss")), True)
+                oFileInfo.CopyTo(System.IO.Path.Combine(sErrorPath, oFileInfo.Name & DateNow.ToString("MMddyyyyHHmmss")), True)
                 oFileInfo.Delete()
             End If
 

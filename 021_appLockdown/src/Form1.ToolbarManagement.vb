@@ -1092,12 +1092,12 @@ Partial Public Class Form1
                                         Directory.CreateDirectory(Path.Combine(objFileInfo.Directory.FullName, "Archive"))
                                     End If
                                     ' The archive copy keeps the full original name, extension
-                                    ' included, and gets 14 digits of MMddyyyyhhmmss appended. For
+                                    ' included, and gets 14 digits of MMddyyyyHHmmss appended. For
                                     ' example, "products.CSV" becomes "products.CSV" followed by
                                     ' the timestamp. The copy overwrites an existing file of the
                                     ' same name, and the source is deleted only after the copy
                                     ' succeeds.
-                                    objFileInfo.CopyTo(Path.Combine(objFileInfo.Directory.FullName, "Archive/" & objFileInfo.Name & DateTime.Now.ToString("MMddyyyyhhmmss")), True)
+                                    objFileInfo.CopyTo(Path.Combine(objFileInfo.Directory.FullName, "Archive/" & objFileInfo.Name & DateTime.Now.ToString("MMddyyyyHHmmss")), True)
                                     objFileInfo.Delete()
                                 End If
                             End If
@@ -1126,7 +1126,7 @@ Partial Public Class Form1
                                     If (Not Directory.Exists(Path.Combine(importStatus, "Archive"))) Then
                                         Directory.CreateDirectory(Path.Combine(objFileInfo.Directory.FullName, "Archive"))
                                     End If
-                                    objFileInfo.CopyTo(Path.Combine(objFileInfo.Directory.FullName, "Archive/" & objFileInfo.Name & DateTime.Now.ToString("MMddyyyyhhmmss")), True)
+                                    objFileInfo.CopyTo(Path.Combine(objFileInfo.Directory.FullName, "Archive/" & objFileInfo.Name & DateTime.Now.ToString("MMddyyyyHHmmss")), True)
                                     objFileInfo.Delete()
                                 End If
                             End If
@@ -1159,7 +1159,7 @@ Partial Public Class Form1
                                     If (Not Directory.Exists(Path.Combine(importStatus, "Archive"))) Then
                                         Directory.CreateDirectory(Path.Combine(objFileInfo.Directory.FullName, "Archive"))
                                     End If
-                                    objFileInfo.CopyTo(Path.Combine(objFileInfo.Directory.FullName, "Archive/" & objFileInfo.Name & DateTime.Now.ToString("MMddyyyyhhmmss")), True)
+                                    objFileInfo.CopyTo(Path.Combine(objFileInfo.Directory.FullName, "Archive/" & objFileInfo.Name & DateTime.Now.ToString("MMddyyyyHHmmss")), True)
                                     objFileInfo.Delete()
                                 End If
                             End If
@@ -1174,7 +1174,7 @@ Partial Public Class Form1
                                 If (Not Directory.Exists(Path.Combine(importStatus, "Failures"))) Then
                                     Directory.CreateDirectory(Path.Combine(objFileInfo.Directory.FullName, "Failures"))
                                 End If
-                                objFileInfo.CopyTo(Path.Combine(objFileInfo.Directory.FullName, "Failures/" & objFileInfo.Name & DateTime.Now.ToString("MMddyyyyhhmmss")), True)
+                                objFileInfo.CopyTo(Path.Combine(objFileInfo.Directory.FullName, "Failures/" & objFileInfo.Name & DateTime.Now.ToString("MMddyyyyHHmmss")), True)
                                 objFileInfo.Delete()
                             End If
                         End If
@@ -1239,7 +1239,7 @@ Partial Public Class Form1
                                 If (Not Directory.Exists(Path.Combine(importStatus, "Archive"))) Then
                                     Directory.CreateDirectory(Path.Combine(objFileInfo.Directory.FullName, "Archive"))
                                 End If
-                                objFileInfo.CopyTo(Path.Combine(objFileInfo.Directory.FullName, "Archive/" & objFileInfo.Name & DateTime.Now.ToString("MMddyyyyhhmmss")), True)
+                                objFileInfo.CopyTo(Path.Combine(objFileInfo.Directory.FullName, "Archive/" & objFileInfo.Name & DateTime.Now.ToString("MMddyyyyHHmmss")), True)
                                 objFileInfo.Delete()
                             End If
                         End If
@@ -1252,7 +1252,7 @@ Partial Public Class Form1
                                 If (Not Directory.Exists(Path.Combine(importStatus, "Failures"))) Then
                                     Directory.CreateDirectory(Path.Combine(objFileInfo.Directory.FullName, "Failures"))
                                 End If
-                                objFileInfo.CopyTo(Path.Combine(objFileInfo.Directory.FullName, "Failures/" & objFileInfo.Name & DateTime.Now.ToString("MMddyyyyhhmmss")), True)
+                                objFileInfo.CopyTo(Path.Combine(objFileInfo.Directory.FullName, "Failures/" & objFileInfo.Name & DateTime.Now.ToString("MMddyyyyHHmmss")), True)
                                 objFileInfo.Delete()
                             End If
                         End If
