@@ -20,7 +20,7 @@ Namespace BookingKiosk
         Public Sub New(Port As String)
             MyBase.New()
             Dim urlSetting As String = "http://localhost:" & Port & "/BookingKiosk"
-            If urlSetting IsNot Nothing Then
+            If Not String.IsNullOrEmpty(Port) Then
                 Me.Url = urlSetting
             Else
                 Me.Url = "http://localhost:8080/BookingKiosk"
