@@ -242,10 +242,11 @@ Public Class BratevioDirectResidentImport
             End If
 
             ' Recording the ID here keeps the resident out of the release pass. An exception
-            ' before this line leaves the ID unrecorded.
+            ' before this line records the ID in the handler below.
             _FoundResidentArray.Add(LineData.PermNum)
         Catch ex As Exception
             EventLogEntry(Me.GetType, "Bratevio Direct Error: " & ex.ToString, EventLogType.Error)
+            _FoundResidentArray.Add(LineData.PermNum)
         End Try
 
     End Sub
@@ -354,7 +355,7 @@ Public Class BratevioDirectResidentImport
                     End If
                 End If
             Catch ex As Exception
-
+                EventLogEntry(Me.GetType, "Bratevio Direct Interface encountered a problem. Could not release resident: " & Resident.ResidentIDString & vbNewLine & ex.ToString, EventLogType.Error)
             End Try
 
         Next
