@@ -282,10 +282,12 @@ Public Class CCW_HistoryImport
                               Resident.CheckDisbursement(Globals.GlobalSettings.Database, Nothing, Payee, CheckNum, CheckAmount, Comment, False, False, DatePosted, DatePosted, "", 1, 0, Globals.GlobalSettings.CashDrawer.BankAccountID, False)
                            Catch ex As Exception
                               ' A reused check number is replaced by a cash disbursement of the
-                              ' row's own amount, with a note. Any other exception is caught here
-                              ' and the row posts nothing.
+                              ' row's own amount, with a note. Any other exception is rethrown,
+                              ' which rolls back the whole import.
                               If ex.Message.IndexOf("already been written") >= 0 Then
                                  Resident.CashDisbursement(Globals.GlobalSettings.Database, Nothing, dr("tran_amt") * 100, "Import Note: Check " & CheckNum & " has already been written once." & ControlChars.NewLine & Comment, True, DatePosted, DatePosted, , 1)
+                              Else
+                                 Throw
                               End If
                            End Try
                         Case 67 'fingerprint.  fee taken for fingerprinting... Release address
@@ -403,6 +405,7 @@ Public Class CCW_HistoryImport
          Globals.GlobalSettings.Database.RollbackTransaction()
       Finally
          CancelOverrideDate()
+         _Conn.Close()
       End Try
 
    End Sub
