@@ -115,9 +115,8 @@ Public Class CISJMSInterface
             End If
 
             Resident.ResidentIDString = CurImport.InmateID.Trim
-            ' Changes only decides whether an existing resident is saved. Gender, EthnicCode,
-            ' PrivilegeLevel and EntityGroup do not set it, so a change to those alone is not
-            ' written.
+            ' Changes only decides whether an existing resident is saved. PrivilegeLevel and
+            ' EntityGroup do not set it, so a change to those alone is not written.
             If Resident.LastName <> CurImport.LastName.Trim Then
                 Resident.LastName = CurImport.LastName.Trim
                 Changes = True
@@ -130,8 +129,8 @@ Public Class CISJMSInterface
                 Resident.MiddleName = CurImport.MiddleName.Trim
                 Changes = True
             End If
-            ' When the birth date failed to parse, this compares and stores Date's default value.
-            If Resident.Birthday <> CurImport.Birthdate Then
+            ' When the birth date failed to parse, Birthdate holds Date's default value and the stored one is kept.
+            If CurImport.Birthdate <> Nothing AndAlso Resident.Birthday <> CurImport.Birthdate Then
                 Resident.Birthday = CurImport.Birthdate
                 Changes = True
             End If
@@ -154,7 +153,9 @@ Public Class CISJMSInterface
 
             Resident.PrivilegeLevel = 5
             Resident.EntityGroup = FinancialEntity.EntityGroupEnum.Resident
+            Dim OldGender As String = Resident.Gender
             Resident.Gender = CurImport.Gender
+            If Resident.Gender <> OldGender Then Changes = True
             If Resident.DriversLicense.Trim <> CurImport.DriversLicense.Trim Then
                 Resident.DriversLicense = CurImport.DriversLicense
                 Changes = True
@@ -165,6 +166,7 @@ Public Class CISJMSInterface
                 Resident.SocialSecurityID = CurImport.SSN
                 Changes = True
             End If
+            Dim OldEthnicCode = Resident.EthnicCode
             If CurImport.Race = "W" Then
                 Resident.EthnicCode = FinancialEntity.EthnicGroupEnum.White
             ElseIf CurImport.Race = "B" Then
@@ -178,6 +180,7 @@ Public Class CISJMSInterface
             Else
                 Resident.EthnicCode = FinancialEntity.EthnicGroupEnum.Unspecified
             End If
+            If Resident.EthnicCode <> OldEthnicCode Then Changes = True
 
             If Resident.IsNew Then
                 Resident.OpenEntity(Database, 0, Transaction.AddTypeEnum.Import, "", Globals.GlobalSettings.UserOptions.AdmitKitEnabled(""), Now, Now, "", 0, 0, Globals.GlobalSettings.UserOptions.SecondAdmitKitEnabled(""))
@@ -238,9 +241,10 @@ Public Class CISJMSInterface
         RetVal.Location2 = RetVal.Housing.Substring(13, 5)
         RetVal.Location3 = RetVal.Housing.Substring(18, 5)
         RetVal.Location4 = RetVal.Housing.Substring(23, 5)
-        ' Lines of 151 to 324 characters enter this branch, and Substring throws for any field
-        ' that ends past the line.
+        ' Lines of 151 to 324 characters enter this branch and are padded with spaces to the
+        ' full record.
         If Line.Length > CISImportFormat.Housing_Start + CISImportFormat.Housing_Length Then
+            Line = Line.PadRight(CISImportFormat.DLNumber_Start + CISImportFormat.DLNumber_Length)
             RetVal.SSN = Line.Substring(CISImportFormat.SSN_Start, CISImportFormat.SSN_Length).Trim
             RetVal.StreetAddress = Line.Substring(CISImportFormat.StreetAddress_start, CISImportFormat.StreetAddress_Length).Trim
             ' The apartment is appended untrimmed, so a blank apartment leaves a space plus 8

@@ -111,7 +111,7 @@ Public Class clCiscoCalrevelImport
     Protected Overrides Function ProcessImportLine(Line As String, LineNumber As Integer) As String
         ' Uses the other format's bound, 122 + 28 = 150. Shorter lines are skipped with no error,
         ' so the parser's own check with the same bound never throws from here. A line of 150 to
-        ' 190 characters passes, but Substring throws for fields that end past it.
+        ' 190 characters passes, and the parser pads it with spaces to the full record.
         If Line.Length < CISJMSInterface.CISImportFormat.Housing_Start + CISJMSInterface.CISImportFormat.Housing_Length Then Exit Function
         Dim Database As clDatabase.Database = Globals.GlobalSettings.Database
         Dim Entities As New FinancialEntityList
@@ -197,6 +197,7 @@ Public Class clCiscoCalrevelImport
         Dim RetVal As ImportLine
 
         If Line.Length < CISJMSInterface.CISImportFormat.Housing_Start + CISJMSInterface.CISImportFormat.Housing_Length Then Throw New Exception("Import failure.  Line " & LineNumber & " does not contain enough data.")
+        Line = Line.PadRight(CiscoImportFormat.Zip_Start + CiscoImportFormat.Zip_Length)
 
         RetVal.HasAddress = False
         ' CLng drops leading zeros, so "000000012345" is stored as "12345". A blank or non-numeric
