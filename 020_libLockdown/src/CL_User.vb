@@ -829,7 +829,7 @@ Public Class User
     Private Function SaveSettingDB(ByVal sName As String, ByVal sValue As String, ByVal iStationID As Long, ByVal Database As Database) As String
         Try
             Dim iCnt As Integer
-            Dim lStationID As Long
+            Dim lStationID As Long = iStationID
             Dim sSQL As String
             iCnt = Database.SQLScalar("SELECT COUNT(Name) FROM Registry WHERE (StationID = 0 OR StationID = " & lStationID.ToString & ") AND (UserID = 0 OR UserID = " & UserID.ToString & ") AND Name = '" & Replace(Trim(sName), "'", "''") & "' ")
             If iCnt < 1 Then
