@@ -34,15 +34,15 @@ Public Class CSGPhoneInterface
         If (response.status.ToLower() = "success") Then
             Result.Response = WSCallResponse.Responses.Success
             Result.Message = response.message
-        ElseIf (response.status.ToLower() = "error" And response.message.ToLower().Contains("duplicate")) Then
+        ElseIf (response.status.ToLower() = "error" AndAlso response.message IsNot Nothing AndAlso response.message.ToLower().Contains("duplicate")) Then
             Result.Response = WSCallResponse.Responses.Duplicate
             Result.Message = response.message
-        ElseIf (response.status.ToLower() = "error" AndAlso response.message.ToLower().Contains("maximum")) Then
+        ElseIf (response.status.ToLower() = "error" AndAlso response.message IsNot Nothing AndAlso response.message.ToLower().Contains("maximum")) Then
             Result.Response = WSCallResponse.Responses.Overage
             Result.Message = response.message
         Else
             Result.Response = WSCallResponse.Responses.Failure
-            Result.Message = response.status & " : " & If(response.message IsNot Nothing, " : " & response.message, "")
+            Result.Message = response.status & If(response.message IsNot Nothing, " : " & response.message, "")
         End If
 
         Return Result
@@ -84,7 +84,7 @@ Public Class CSGPhoneInterface
 
                         If TransactionID > 0 Then
                             Result.Response = WSCallResponse.Responses.Success
-                            Result.Message = Result.Message
+                            Result.Message = RefundDebittimeResponse.message
                         Else
                             Result.Response = WSCallResponse.Responses.Failure
                             Result.Message = "Failed to create Phone Time Refund in Lockdown"
