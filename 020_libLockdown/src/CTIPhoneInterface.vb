@@ -188,7 +188,7 @@ Public Class CTIPhoneInterface
         Try
             GlobalSettings.Database.JoinTransaction()
             Dim d As New DebitRefund
-            d.inmate_id = Entity.ResidentIDString
+            d.inmate_id = rn
             d.trans_id = InterfaceTransID
             d.auth_obj = MakeAuthObject()
             r = Service.DebitRefund(d)
