@@ -44,6 +44,10 @@ Public Class Cache(Of keyType, valueType)
         If CacheCapActive Then
             RemoveZombieKeys()
             RemoveZombieCache()
+        Else
+            For Each cachedEntry In _cachedItems
+                If cachedEntry.Value.IsExpired Then Remove(cachedEntry.Key)
+            Next
         End If
 
         RemoveExpiredCache()
@@ -58,16 +62,16 @@ Public Class Cache(Of keyType, valueType)
     Private Property _cacheLock As Object = New Object
     Private Sub RemoveZombieKeys()
         SyncLock _cacheLock
-            Dim cleanedQueue As New Stack(Of keyType)
+            Dim cleanedQueue As New Queue(Of keyType)
             For Each cachedKey In _cachedItemsQueue
                 ' Me(cachedKey) is the default Contains property, which also purges expired
                 ' items before checking.
-                If Me(cachedKey) Then cleanedQueue.Push(cachedKey)
+                If Me(cachedKey) Then cleanedQueue.Enqueue(cachedKey)
             Next
 
             _cachedItemsQueue = New ConcurrentQueue(Of keyType)
             While cleanedQueue.Count > 0
-                _cachedItemsQueue.Enqueue(cleanedQueue.Pop())
+                _cachedItemsQueue.Enqueue(cleanedQueue.Dequeue())
             End While
         End SyncLock
     End Sub
@@ -98,6 +102,8 @@ Public Class Cache(Of keyType, valueType)
     Default Public ReadOnly Property Contains(ByVal itemKey As keyType) As Boolean
         Get
             RemoveExpiredCache()
+            Dim cachedItem As CacheItem(Of valueType) = Nothing
+            If _cachedItems.TryGetValue(itemKey, cachedItem) AndAlso cachedItem.IsExpired Then Remove(itemKey)
             Return _cachedItems.ContainsKey(itemKey)
         End Get
     End Property
@@ -105,14 +111,17 @@ Public Class Cache(Of keyType, valueType)
     Public Sub Cache(ByVal cacheKey As keyType, ByVal cacheItem As valueType, ByVal durationToCacheInMinutes As Integer)
         Dim newCacheItem As New CacheItem(Of valueType)(cacheItem, durationToCacheInMinutes)
 
-        '' Insert new value or update existing value
-        _cachedItems(cacheKey) = newCacheItem
-        If CacheCapActive Then
-            '' Add key to queue based off of age
-            _cachedItemsQueue.Enqueue(cacheKey)
+        SyncLock _cacheLock
+            Dim isNewKey As Boolean = Not _cachedItems.ContainsKey(cacheKey)
+            '' Insert new value or update existing value
+            _cachedItems(cacheKey) = newCacheItem
+            If CacheCapActive AndAlso isNewKey Then
+                '' Add key to queue based off of age
+                _cachedItemsQueue.Enqueue(cacheKey)
 
-            FilterCacheBasedOffMaxCacheItems()
-        End If
+                FilterCacheBasedOffMaxCacheItems()
+            End If
+        End SyncLock
     End Sub
 
     Private Sub FilterCacheBasedOffMaxCacheItems()
@@ -147,7 +156,9 @@ Public Class Cache(Of keyType, valueType)
 
         If CacheCapActive Then
             '' Remove key from _cachedItemsQueue
-            _cachedItemsQueue?.TryDequeue(cacheKey)
+            SyncLock _cacheLock
+                _cachedItemsQueue = New ConcurrentQueue(Of keyType)(_cachedItemsQueue.Where(Function(queuedKey) Not EqualityComparer(Of keyType).Default.Equals(queuedKey, cacheKey)))
+            End SyncLock
         End If
     End Sub
 
