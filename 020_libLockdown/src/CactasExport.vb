@@ -154,9 +154,9 @@ Public Class CactasExport
             DepositorLastName(DepositorSurname)
         }
 
-                ' Pairs are joined as key=value with "&" and the values are not encoded. That is
-                ' why the name builders strip "&" and "=".
-                Dim Parameter_String As Object = String.Join("&", parameters.Select(Function(X) $"{X.Key}={X.Value}"))
+                ' Pairs are joined as key=value with "&" and each value is URL-encoded. The name
+                ' builders also strip "&" and "=".
+                Dim Parameter_String As Object = String.Join("&", parameters.Select(Function(X) $"{X.Key}={WebUtility.UrlEncode(Convert.ToString(X.Value))}"))
                 Dim ByteArray As Object = Encoding.UTF8.GetBytes(Parameter_String)
                 Dim URLString As Object = $"{GlobalSettings.UserOptions.CactasExportURL.Trim}/Services/Public/V1/Resident/Deposit.ashx"
                 Request = WebRequest.CreateHttp(URLString)
@@ -307,7 +307,7 @@ Public Class CactasExport
 
     Private Shared Function DepositorLastName(ByVal lastName As String) As KeyValuePair(Of String, Object)
         ' Removing "&" and "=" keeps a name from ending a pair early or adding an extra pair to
-        ' the form body. Other characters are sent unchanged.
+        ' the form body. Other characters are kept.
         Return New KeyValuePair(Of String, Object)(_qkioskLastName, lastName.Replace("&", "").Replace("=", ""))
     End Function
 
