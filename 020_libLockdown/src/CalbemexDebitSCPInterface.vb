@@ -131,6 +131,7 @@ Public Class CalbemexDebitSCPInterface
 
         Me.FileContents = sb.ToString
         Call Me.ExportFile()
+        Return True
 
     End Function
 
