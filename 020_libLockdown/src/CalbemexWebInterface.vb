@@ -256,7 +256,7 @@ Public Class CalbemexWebInterface
                 Dim Balance As Double
                 ' GetInfo reports a missing account (103) as success with Status NotFound, so an
                 ' absent account still reaches the create branch below.
-                If (GetInfo(Inmate, Balance, Status, LookupResponse) OrElse LookupResponse.StatusCode = 103) Then
+                If (GetInfo(Inmate, Balance, Status, LookupResponse) OrElse (LookupResponse IsNot Nothing AndAlso LookupResponse.StatusCode = 103)) Then
                     If Not Inmate.IsActive Then
                         Select Case Status
                             Case AccountStatus.Inactive
@@ -285,7 +285,7 @@ Public Class CalbemexWebInterface
                                 ' Inside this branch Inmate.IsActive is already True, so only
                                 ' SendCreateUpdateToCalbemex decides whether to reactivate.
                                 If GlobalSettings.UserOptions.SendCreateUpdateToCalbemex AndAlso ((Inmate.IsActive OrElse (Not Inmate.IsActive AndAlso IsReopen))) Then
-                                    Dim ActivateResponse As ActivateAccountResponse = Svc.ActivateAccount(SecurityToken, _EndPoint, Guid.NewGuid.ToString("N"), Date.Now, _UserName, _CustomerID, Inmate.PhoneInterfaceResidentID, Inmate.PhonePassword, (GlobalSettings.UserOptions.CalbemexSCPFirstCallFree = "Y")).ActivateAccountResponse
+                                    Dim ActivateResponse As ActivateAccountResponse = Svc.ActivateAccount(SecurityToken, _EndPoint, Guid.NewGuid.ToString("N"), Date.Now, _UserName, _CustomerID, Inmate.PhoneInterfaceResidentID, InmatePin(Inmate), (GlobalSettings.UserOptions.CalbemexSCPFirstCallFree = "Y")).ActivateAccountResponse
                                     If IsSuccessful(ActivateResponse) Then
                                         ' UpdateAccount receives the lookup taken before
                                         ' activation, not a fresh one.
@@ -309,7 +309,7 @@ Public Class CalbemexWebInterface
                                     If Inmate.GetCallingRestriction IsNot Nothing Then CallingRestrictionName = Inmate.GetCallingRestriction.Name
                                     ' The caller's TransactionID is the request ID here, which
                                     ' ties the remote create to the local transaction.
-                                    Dim CreateResponse As CreateAccountResponse = Svc.CreateAccount(SecurityToken, _EndPoint, TransactionID.ToString("N"), Date.Now, _UserName, _CustomerID, _SiteID, Inmate.PhoneInterfaceResidentID, Inmate.PhonePassword, Inmate.FirstName, InmateMiddleName(Inmate.MiddleName), Inmate.LastName, InmateHousing(Inmate), (GlobalSettings.UserOptions.CalbemexSCPFirstCallFree = "Y"), CallingRestrictionName, CallingRestrictionEnabled).CreateAccountResponse
+                                    Dim CreateResponse As CreateAccountResponse = Svc.CreateAccount(SecurityToken, _EndPoint, TransactionID.ToString("N"), Date.Now, _UserName, _CustomerID, _SiteID, Inmate.PhoneInterfaceResidentID, InmatePin(Inmate), Inmate.FirstName, InmateMiddleName(Inmate.MiddleName), Inmate.LastName, InmateHousing(Inmate), (GlobalSettings.UserOptions.CalbemexSCPFirstCallFree = "Y"), CallingRestrictionName, CallingRestrictionEnabled).CreateAccountResponse
                                     ReturnObj = CreateResponse
                                 Else
                                     ReturnObj = LookupResponse
@@ -439,8 +439,9 @@ Public Class CalbemexWebInterface
                     Else
                         ' This account number has no active local resident. Look it up among all
                         ' residents to decide between release and refund.
-                        residents.DBFind(False, FinancialEntityList.DBFindEnum.ByPhoneInterfaceResidentID, account.AccountNumber, Nothing, False)
-                        If residents.Count > 1 Then Resident = residents.Find(FinancialEntityList.FindEnum.ByPhoneInterfaceResidentID, account.AccountNumber)
+                        Dim matchingResidents As New FinancialEntityList
+                        matchingResidents.DBFind(False, FinancialEntityList.DBFindEnum.ByPhoneInterfaceResidentID, account.AccountNumber, Nothing, False)
+                        If matchingResidents.Count > 0 Then Resident = matchingResidents.Find(FinancialEntityList.FindEnum.ByPhoneInterfaceResidentID, account.AccountNumber)
                         If Resident Is Nothing Then
                             Errors += "ResidentID " & account.AccountNumber & " does not exist in Lockdown." & (ChrW(13) & ChrW(10))
                             ' Remote accounts with no local resident are released without refund.
@@ -592,7 +593,7 @@ Public Class CalbemexWebInterface
                         End If
                         IsValid = True
                     Catch ex As Exception
-                        EventLogEntry(GetType(CalbemexWebInterface), "Refund of phone time failed for: " & Inmate.DisplayNameID & " because: " & ex.Message & ".  Account left open for manual user review. Remote TransID of : " & CloseResponse.TransactionId.ToString, EventLogType.[Error])
+                        EventLogEntry(GetType(CalbemexWebInterface), "Refund of phone time failed for: " & Inmate.DisplayNameID & " because: " & ex.Message & ".  Account left open for manual user review. Remote TransID of : " & If(CloseResponse IsNot Nothing, CloseResponse.TransactionId.ToString, CloseAndReleaseResponse.TransactionId.ToString), EventLogType.[Error])
                         ' Rethrowing sends control to the outer handler, which rolls back the
                         ' joined transaction and returns False.
                         Throw
