@@ -9,7 +9,7 @@ Public Class CaldenexActivityImport : Inherits TFFileFromString
         Dim RecordVersion As Integer
         Dim TerminalID As String
         Dim Name As String
-        Dim CardNumber As Integer
+        Dim CardNumber As String
         Dim ProxyNumber As String
         Dim ClientKey As String
         Dim DateTime As Date
@@ -119,7 +119,7 @@ Public Class CaldenexActivityImport : Inherits TFFileFromString
         ' The sign is dropped and the value is turned into cents, so "-12.34" becomes 1234. The
         ' transaction type supplies the direction.
         il.Amount = CLng(Math.Abs(CDbl(stringArray(CInt(CaldenexActivityFormat.Amount)).Trim(Chr(34))) * 100))
-        il.CardNumber = CInt(stringArray(CInt(CaldenexActivityFormat.CardNumber)).Trim(Chr(34)))
+        il.CardNumber = stringArray(CInt(CaldenexActivityFormat.CardNumber)).Trim(Chr(34))
         il.ClientKey = stringArray(CInt(CaldenexActivityFormat.ClientKey)).Trim(Chr(34))
         ' A value without a zone marker is treated as UTC by ToLocalTime and shifted to this
         ' machine's time zone.

@@ -152,6 +152,24 @@ Public Class ImportExportTests
     End Sub
 
     <Fact>
+    Public Sub CaldenexActivityFileWithFullCardNumbersImports()
+        Dim Entities As New FinancialEntityList
+        Dim CardFund As FinancialEntity = Entities.NewEntity
+        CardFund.EntityGroup = FinancialEntity.EntityGroupEnum.SiteFund
+        CardFund.LastName = "WR DEBIT CARDS"
+        CardFund.OpenEntity(Globals.GlobalSettings.Database, 0, Transaction.AddTypeEnum.Cash, "")
+        Globals.GlobalSettings.UserOptions.WorkReleaseDirectDepositDebitCardFundID = CInt(CardFund.EntityID)
+        Globals.GlobalSettings.UserOptions.WorkReleaseDirectDepositCardPropertyGroupID = 1
+
+        ' The card company's activity file names each card by its full 16-digit number.
+        Dim FileName As String = Path.Combine(_Folder, "WRT_0105.csv")
+        File.WriteAllLines(FileName, {"RecordVersion,TerminalID,Name,CardNumber,ProxyNumber,ClientKey,DateTimeUTC,TransactionType,TermDescription,Amount",
+            "1,T1,WALT WEST,4111111111111234,P100,K1,2026-01-05T10:00:00Z,ACH_Fed_Add_Funds,LOAD,25.00"})
+        Dim Import As New CaldenexActivityImport With {.FileName = FileName}
+        Import.Import()
+    End Sub
+
+    <Fact>
     Public Sub PhoneRosterExportWritesOneLineEachResident()
         Dim db As clDatabase.Database = Globals.GlobalSettings.Database
         Globals.GlobalSettings.UserOptions.ICSEnforcerExportPath = _Folder
