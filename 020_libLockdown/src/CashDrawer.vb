@@ -710,6 +710,9 @@ Public Class CashDrawer
         PettyCountTrans.IsCleared = True
         PettyCountTrans.CommentOrig = Comment
 
+        Dim database As clDatabase.Database = GlobalSettings.Database
+        Try
+        database.JoinTransaction()
         PettyCountTrans.DBNew()
         PettyCountTrans.Post(True)
 
@@ -740,6 +743,12 @@ Public Class CashDrawer
             trans.MoneyCountID = PettyCountTrans.TransactionID
             trans.DBUpdate()
         Next
+
+        database.CommitTransaction()
+        Catch e As Exception
+            database.RollbackTransaction()
+            Throw
+        End Try
 
         Return PettyCountTrans.TransactionID
     End Function
