@@ -181,8 +181,7 @@ Public Class CashDrawerList
     End Property
 
     Public Overrides Sub Add(ByVal value As CashDrawer)
-        Dim typ As CashDrawer
-        If value.GetType Is typ.GetType Then
+        If value.GetType Is GetType(CashDrawer) Then
             _table.AddCashDrawersRow(value.DataRow)
         Else
             Throw New Exception("Bad data type")
@@ -204,9 +203,11 @@ Public Class CashDrawerList
             For Each row In _table.Rows
                 If row.CashDrawerID = value.CashDrawerID Then
                     _table.Rows.Remove(row)
+                    bRet = True
                     Exit For
                 End If
             Next
+            Return bRet
         End If
     End Function
 
