@@ -71,9 +71,9 @@ Public Class CashlessProductImport
             ImportLine.ProductGroup = Fields(ProductFormat.ProductGroup)
         End If
 
-        ' The price is stored in cents, so 1.25 becomes 125. CDec reads the text in the current
+        ' The price is stored in cents, so 1.25 becomes 125. The text is read with the invariant
         ' culture, and any part of a cent is rounded when assigned to the Integer.
-        ImportLine.Price = CDec(Fields(ProductFormat.Price)) * 100
+        ImportLine.Price = Decimal.Parse(Fields(ProductFormat.Price), Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture) * 100
         ImportLine.Restriction = Fields(ProductFormat.Restriction)
 
         Return ImportLine
@@ -110,7 +110,8 @@ Public Class CashlessProductImport
         'Make sure there are products before deactivating any
         If _ProductCount > 30 Then
             For Each Product As Product In _Products
-                If Not _ImportedProducts.Contains(Product.ProductID) Then
+                Dim InvProduct As InventoryProduct = _InventoryProducts.Find(InventoryProductList.FindEnum.ByProductID, Product.ProductID)
+                If Not _ImportedProducts.Contains(Product.ProductID) AndAlso InvProduct IsNot Nothing AndAlso Not InvProduct.IsOnsiteItem Then
                     Product.IsActive = False
                     Product.DBUpdate()
                 End If
