@@ -58,12 +58,12 @@ Public Class CashlessResidentsXLS
             d.Fill(ds, "cashless")
             Success = True
         Catch ex As Exception
-            MsgBox(ex.Message)
             Try
                 b.Close()
             Catch ex2 As Exception
 
             End Try
+            Throw
         End Try
 
         If Success Then
@@ -83,6 +83,7 @@ Public Class CashlessResidentsXLS
                 _Warnings = _Warnings & AfterImport()
                 _Database.CommitTransaction()
             Catch ex As Exception
+                b.Close()
                 _Database.RollbackTransaction()
 
                 Throw ex.GetBaseException
