@@ -134,6 +134,7 @@ Public Class CheckGroupList
         For Each row As dsCheckGroups.CheckGroupsRow In _table.Rows
             If row.GroupID = value.GroupID Then
                 _table.Rows.Remove(row)
+                Remove = True
                 Exit For
             End If
         Next
