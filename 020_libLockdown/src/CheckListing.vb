@@ -36,9 +36,10 @@ Public Class CheckListing
         _Document.ColumnWidth(8, 91)
         _Document.ColumnWidth(9, 91)
         ' FileMode.Create replaces any existing file at this path.
-        Dim FS As New System.IO.FileStream(documentName, IO.FileMode.Create)
-        _Document.Save(FS)
-        FS.Close()
+        Using FS As New System.IO.FileStream(documentName, IO.FileMode.Create)
+            _Document.Save(FS)
+            FS.Close()
+        End Using
     End Sub
 
     Public Sub AddReportHeader()
