@@ -50,6 +50,7 @@ Public Class CheckWriteImport
         If LineNumber < 2 Then Exit Function
 
         Dim objLine As ImportLine = ParseAlriVoTransLine(Line, LineNumber)
+        If objLine.Comment Is Nothing Then Exit Function
 
         Dim er As FinancialEntity
 
@@ -66,12 +67,12 @@ Public Class CheckWriteImport
             Else
                 Call _Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityName, objLine.InmateID.Trim)
             End If
-            If _Residents.Count < 1 And objLine.InmateID <> 0 Then
+            If _Residents.Count < 1 And Not IsNoResident(objLine.InmateID) Then
                 If _Residents.Count < 1 Then
                     Throw New Exception("Line " & LineNumber.ToString & " missing account.")
                 End If
             End If
-            If objLine.InmateID <> 0 Then
+            If Not IsNoResident(objLine.InmateID) Then
                 er = _Residents.Item(0)
             End If
 
@@ -84,6 +85,9 @@ Public Class CheckWriteImport
             End If
 
             If Not (MultipleMode) Then
+                If er Is Nothing Then
+                    Throw New Exception("Line " & LineNumber.ToString & " missing account.")
+                End If
                 Try
                     ' add check write transaction
                     er.CheckDisbursement(GlobalSettings.Database,
@@ -102,7 +106,7 @@ Public Class CheckWriteImport
 
                 End Try
 
-            ElseIf (MultipleMode = True And (objLine.CheckNumber.Length = 0 And objLine.InmateID <> 0)) Then
+            ElseIf (MultipleMode = True And (objLine.CheckNumber.Length = 0 And Not IsNoResident(objLine.InmateID))) Then
 
                 ' A resident line with no check number carries its share in the Comment field, in
                 ' dollars. For example, 12.50 becomes 1250.
@@ -158,11 +162,20 @@ Public Class CheckWriteImport
 
     Protected Overrides Function AfterImport() As String
 
+        ' The last check has no later check number to close it out, so it is written here.
+        If MultipleMode And _LastCheckNumber IsNot Nothing Then
+            _OldChecksFund.CheckDisbursement(GlobalSettings.Database, Nothing, _LastCheckPayee, _LastCheckNumber, CLng(_LastCheckAmount * 100), "Imported Check", False, True, _LastCheckDate, _LastCheckDate, "", 0, 0, GlobalSettings.CashDrawer.BankAccountID, True)
+        End If
+
         RaiseEvent ImportComplete()
 
     End Function
 
     Public Event ImportComplete()
+
+    Private Function IsNoResident(InmateID As String) As Boolean
+        Return IsNumeric(InmateID) AndAlso CDbl(InmateID) = 0
+    End Function
 
     Private Function ParseAlriVoTransLine(Line As String, LineNumber As Integer) As ImportLine
         Dim strAryLine() As String
@@ -170,8 +183,8 @@ Public Class CheckWriteImport
 
         strAryLine = Line.Split(Delim)
 
-        ' A line without a semicolon returns an empty ImportLine.
-        If strAryLine.GetUpperBound(0) < 1 Then
+        ' A line without the resident column returns an empty ImportLine.
+        If strAryLine.GetUpperBound(0) < TFAlriVoTransFormat.InmateId Then
             Exit Function
         End If
 

@@ -199,4 +199,31 @@ Public Class ImportExportTests
         Assert.Contains("0012,ROE,RICHARD,Q,T,4321,03041990,6789", File.ReadAllLines(Written))
     End Sub
 
+    <Fact>
+    Public Sub MultipleCheckImportWritesTheLastCheckOfTheFile()
+        Dim Entities As New FinancialEntityList
+        Dim OldChecks As FinancialEntity = Entities.NewEntity
+        OldChecks.EntityGroup = FinancialEntity.EntityGroupEnum.SiteFund
+        OldChecks.LastName = "Old Checks"
+        OldChecks.Name = "Old Checks"
+        OldChecks.OpenEntity(Globals.GlobalSettings.Database, 0, Transaction.AddTypeEnum.Cash, "")
+        Dim Resident As FinancialEntity = Entities.NewEntity
+        Resident.EntityGroup = FinancialEntity.EntityGroupEnum.Resident
+        Resident.ResidentIDString = "7100"
+        Resident.LastName = "WEST"
+        Resident.FirstName = "WALT"
+        Resident.OpenEntity(Globals.GlobalSettings.Database, 5000, Transaction.AddTypeEnum.Cash, "")
+
+        ' One check of $30.00, the resident's share of it on the line below: the file's last check.
+        Dim FileName As String = Path.Combine(_Folder, "checks.txt")
+        File.WriteAllLines(FileName, {"Check;Date;Amount;PayTo;Resident;Comment",
+            "5001;01/05/2026;30.00;WALT WEST;0;MULTIPLE",
+            ";01/05/2026;0;;7100;30.00"})
+        Dim Import As New CheckWriteImport With {.MultipleMode = True, .FileName = FileName}
+        Import.Import()
+
+        Assert.Equal(2000L, CLng(Resident.GetPrimaryAccountBalance))
+        Assert.Equal(0L, CLng(OldChecks.GetPrimaryAccountBalance))
+    End Sub
+
 End Class
