@@ -59,7 +59,7 @@ Public Class ComAppDebitServiceMock
 	End Function
 
 	Public Function SynchronizeAccounts(ByVal ProxySecurityToken As String, ByVal Endpoint As String, ByVal FacilityCode As String, ByVal Accts() As ComAppDebitTimeProxy.EntityObject) As ComAppDebitTimeProxy.ResponseObject() Implements IComAppDebitService.SynchronizeAccounts
-		Dim ResponseObjs(1) As ComAppDebitTimeProxy.ResponseObject
+		Dim ResponseObjs(0) As ComAppDebitTimeProxy.ResponseObject
 		ResponseObjs(0) = New ComAppDebitTimeProxy.ResponseObject
 		ResponseObjs(0).Success = True
 		Return ResponseObjs

@@ -95,7 +95,7 @@ Public Class TelmatePhoneServiceMock
     End Function
 
     Public Function SynchronizeAccounts(AuthObject As TelmatePhoneInterfaceWS.AuthObject, EntityObject() As TelmatePhoneInterfaceWS.EntityObject) As TelmatePhoneInterfaceWS.ResponseObject() Implements ITelmatePhoneService.SynchronizeAccounts
-        Dim sync(1) As TelmatePhoneInterfaceWS.ResponseObject
+        Dim sync(0) As TelmatePhoneInterfaceWS.ResponseObject
         sync(0) = New TelmatePhoneInterfaceWS.ResponseObject
         sync(0).Success = True
         Return sync

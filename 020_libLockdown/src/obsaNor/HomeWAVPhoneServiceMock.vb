@@ -115,7 +115,7 @@ Public Class HomeWAVPhoneServiceMock
     End Function
 
     Public Function SynchronizeAccounts(Endpoint As String, Username As String, Password As String, EntityObject() As HomeWAVDebitTimeProxy.InString) As HomeWAVDebitTimeProxy.HomeWAVResponseObject() Implements IHomeWAVPhoneService.SynchronizeAccounts
-        Dim Response(1) As HomeWAVDebitTimeProxy.HomeWAVResponseObject
+        Dim Response(0) As HomeWAVDebitTimeProxy.HomeWAVResponseObject
 
         Response(0) = New HomeWAVDebitTimeProxy.HomeWAVResponseObject
         Response(0).Success = True
