@@ -170,6 +170,7 @@ Public Class CommunicationLinkList
         For Each row As dsCommunicationLinks.CommunicationLinksRow In _table.Rows
             If row.CommunicationLinkID = value.CommunicationLinkID Then
                 _table.Rows.Remove(row)
+                Remove = True
                 Exit For
             End If
         Next
