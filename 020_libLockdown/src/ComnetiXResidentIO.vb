@@ -87,13 +87,13 @@ Public Class ComnetiXResidentIO
         resident.Location4 = importLine.Bed.Trim
 
         resident.EntityGroup = FinancialEntity.EntityGroupEnum.Resident
-        If IsDate(importLine.DOB) Then
+        If importLine.DOB <> DateTime.MinValue Then
             resident.Birthday = importLine.DOB
         End If
 
         ' Codes 1 to 5 map to specific groups. Code 6 and any unknown or empty code become
         ' Unspecified.
-        Select Case importLine.EthnicGroup
+        Select Case importLine.EthnicGroup.Trim
             Case "1"
                 resident.EthnicCode = FinancialEntity.EthnicGroupEnum.White
             Case "2"
@@ -151,9 +151,9 @@ Public Class ComnetiXResidentIO
 
         Dim d As String = residentarray(ComnetiXResidentIO.CyrelorResidentFormat.DOB).Trim(""""c)
 
-        ' The source date is yyyyMMdd, e.g. "19800315", which becomes "03/15/1980". Assigning that
-        ' string to a Date converts it with the current culture's date order. An impossible date
-        ' throws InvalidCastException. Any length other than 8 leaves DOB at its default.
+        ' The source date is yyyyMMdd, e.g. "19800315", which becomes "03/15/1980". That string is
+        ' parsed as month/day/year whatever the current culture. An impossible date
+        ' throws FormatException. Any length other than 8 leaves DOB at its default.
         If d.Length = 8 Then
             Dim m As String
             Dim y As String
@@ -162,7 +162,7 @@ Public Class ComnetiXResidentIO
             y = d.Substring(0, 4)
             m = d.Substring(4, 2)
             dy = d.Substring(6, 2)
-            importLine.DOB = m & "/" & dy & "/" & y
+            importLine.DOB = DateTime.ParseExact(m & "/" & dy & "/" & y, "MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture)
         End If
 
         importLine.Gender = residentarray(ComnetiXResidentIO.CyrelorResidentFormat.Gender).Trim(""""c)
