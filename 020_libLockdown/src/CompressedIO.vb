@@ -124,8 +124,11 @@ Public Class CompressedIO
 
         Catch ex As Exception
             ' The partially written archive is left on disk before the exception is rethrown.
+            Try
+                zipStream.Close()
+            Catch
+            End Try
             fileStreamOut.Close()
-            zipStream.Close()
             Throw ex
         End Try
     End Sub
