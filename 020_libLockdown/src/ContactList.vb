@@ -258,16 +258,17 @@ Public Class ContactList
         If (_bFilterActive) Then
             Throw New Exception("Remove attempted with filter active")
         End If
-        ' Only the first row with a matching ContactID goes. Exit For follows at once, because the
+        ' Only the first row with a matching ContactID goes. Return follows at once, because the
         ' loop stops right after the collection changes.
         For Each Contact As dsContacts.ContactsRow In _table.Rows
             If (Contact.ContactID = value.ContactID) Then
                 ' DataRowCollection.Remove takes the row out of the table outright rather than
                 ' marking it deleted.
                 _table.Rows.Remove(Contact)
-                Exit For
+                Return True
             End If
         Next
+        Return False
     End Function
 
     Public Overrides Function GetEnumerator() As System.Collections.Generic.IEnumerator(Of Contact)
