@@ -499,7 +499,7 @@ Public Class CreditCard
             ' code (1 approved, 2 declined, 3 processing error, 4 held or failed, 0 other). That
             ' code is returned as it stands unless the deposit is recorded below.
             AuthResponse = CCAuthorizeWSPhone(TestMode, Resident, Depositor, GiftCardAmount, FeeAmount, TotalAmount, CCAuthorization, CCTransactionID, Errors, GiftCardNumber, PaymentTicket, Result, SourceType, TransactionGUID, Address, ZIP)
-            If AuthResponse.CCResponse = CCResponseCodes.TransactionApproved Then
+            If AuthResponse IsNot Nothing AndAlso AuthResponse.CCResponse = CCResponseCodes.TransactionApproved Then
                 ' Only a deposit with no caller comment gets the default comment and can trigger
                 ' the credit agreement, either through the PrintBondCCAgree setting or an amount
                 ' over 10000. A caller's comment has the gift card number appended with no
@@ -533,7 +533,7 @@ Public Class CreditCard
                 ' Sent only after the billing and detail records are saved.
                 If SendAgreement Then EmailCreditAgreement(Resident, iTransID, AuthResponse.GCNumber)
                 Result = 1
-            Else
+            ElseIf AuthResponse IsNot Nothing Then
                 Errors = Errors & vbCrLf & vbCrLf & AuthResponse.Message
             End If
         End If
@@ -593,12 +593,14 @@ Public Class CreditCard
             Request.TransactionGUID = GUIDReference
             modMisc.EventLogEntry(GetType(CreditCard), "resident guid: " & Resident.GUIDRef.ToString(), EventLogType.Information)
             If SourceType = SourceTypes.Unspecified Then
+                Response = New CCAuthorizeResponse()
                 Response.CCResponse = CCResponseCodes.ProcessingError
                 Response.Message = "There was an error processing the credit card transactions.  No charges have been made to the card.  Please retry the transaction." & vbCrLf & "Error: SourceType = -1"
             Else
                 Try
                     Response = Service.AuthorizeCreditCard(EnableTestMode, "<service-password>", Guid.Empty, Resident.GUIDRef, Request, WSTokenManager.GetServiceAnswerComponents(Of AccessTokenAnswerComponents)(modMisc.GetCreds()))
                 Catch authEx As Exception
+                    Response = New CCAuthorizeResponse()
                     Dim Lookup As GetCCResponseResult = Service.GetCCResponseSecure(GUIDReference, WSTokenManager.GetServiceAnswerComponents(Of AccessTokenAnswerComponents)(modMisc.GetCreds()))
                     Response.CCAuthorization = Lookup.Transactions(0).CCAuthorization
                     Response.GCNumber = Lookup.Transactions(0).GCNumber
@@ -686,7 +688,7 @@ Public Class CreditCard
                 Result = 1
             Else
                 If Not ResponseParts.Length < 4 Then
-                    Errors = ResponseParts(4).Trim(Char.Parse("|"))
+                    If ResponseParts.Length > 4 Then Errors = ResponseParts(4).Trim(Char.Parse("|"))
                     Try
                         Result = CInt(ResponseParts(0).Trim(Char.Parse("|")))
                     Catch parseEx As Exception
