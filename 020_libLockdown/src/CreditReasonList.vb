@@ -228,7 +228,7 @@ Inherits TableCollectionBase(Of CreditReason)
     Public Enum IDListTypeEnum
         AllCreditReasonID
         AllGUIDRef
-        ActiveCreditReasonID = 0
+        ActiveCreditReasonID
         ActiveGUIDRef
         ActiveCodeDescription
     End Enum
@@ -243,14 +243,20 @@ Inherits TableCollectionBase(Of CreditReason)
         sb.Append("(-1")
         For Each cr As CreditReason In Me
             ' The buffer already holds "(-1" here, so a comma goes before every item.
-            If sb.Length > 1 Then sb.Append(",")
+            If sb.Length > 1 AndAlso (cr.IsActive OrElse Type = IDListTypeEnum.AllCreditReasonID OrElse Type = IDListTypeEnum.AllGUIDRef) Then sb.Append(",")
             Select Case Type
 
                 Case IDListTypeEnum.AllCreditReasonID
                     sb.Append(cr.CreditReasonID)
 
                 Case IDListTypeEnum.AllGUIDRef
-                    sb.Append(cr.GUIDRef)
+                    sb.Append("'").Append(cr.GUIDRef).Append("'")
+
+                Case IDListTypeEnum.ActiveCreditReasonID
+                    If cr.IsActive Then sb.Append(cr.CreditReasonID)
+
+                Case IDListTypeEnum.ActiveGUIDRef
+                    If cr.IsActive Then sb.Append("'").Append(cr.GUIDRef).Append("'")
 
                 Case IDListTypeEnum.ActiveCodeDescription
                     ' Inactive reasons add no code description.
