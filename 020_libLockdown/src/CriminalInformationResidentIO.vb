@@ -133,8 +133,8 @@ Public Class CriminalInformationResidentIO
             End If
         End If
 
-        ' The address fields are read together with Location4, so short lines never touch the
-        ' contact.
+        ' The address fields are read only when all four address columns are present, so short
+        ' lines never touch the contact.
         If Not inputLine.StreetAddr Is Nothing Then
             ' An entity keeps one primary contact; the first one found is overwritten rather than
             ' a second one being added.
@@ -217,6 +217,9 @@ Public Class CriminalInformationResidentIO
 
         If sa.Length > 13 Then
             strReturn.Location4 = sa(TFCriminalInfoResidentFormat.Location4)
+        End If
+
+        If sa.Length > 17 Then
             strReturn.StreetAddr = sa(TFCriminalInfoResidentFormat.StreetAddr)
             strReturn.CityAddr = sa(TFCriminalInfoResidentFormat.CityAddr)
             strReturn.StateAddr = sa(TFCriminalInfoResidentFormat.StateAddr)
