@@ -27,9 +27,8 @@ Public Class CsvImporter
         Try
             f = New IO.StreamReader(IO.File.OpenRead(FileName))
             Dim s As String = f.ReadToEnd
-            ' Splits on CR only. The LF of CRLF line endings stays at the start of the next line
-            ' and is removed by Trim in ParseLines.
-            Dim sa() As String = s.Split(ControlChars.Cr)
+            ' Accepts CRLF, LF and CR line endings. Blank lines are dropped.
+            Dim sa() As String = Array.FindAll(s.Replace(ControlChars.CrLf, ControlChars.Lf).Replace(ControlChars.Cr, ControlChars.Lf).Split(ControlChars.Lf), Function(l As String) l.Trim.Length > 0)
             If sa.Length > 0 Then ParseHeader(sa(0))
             If sa.Length > 1 Then ParseLines(sa)
         Finally
@@ -47,16 +46,16 @@ Public Class CsvImporter
         Next
     End Sub
     Private Sub ParseLines(ByVal Lines() As String)
-        ' One row per line after the header; a trailing line break adds a final near-empty row.
+        ' One row per line after the header.
         ReDim _rows(Lines.Length - 2)
         Dim sa() As String
 
         For i = 0 To Lines.Length - 2
             _rows(i) = New Hashtable
             sa = Lines(i + 1).Trim.Split(_Delimiter)
-            For j As Integer = 0 To sa.Length - 1
+            For j As Integer = 0 To Math.Min(sa.Length, _FieldNames.Length) - 1
                 ' Duplicate header names make Hashtable.Add throw. A line with more fields than
-                ' headers fails on the index, and a line with fewer simply lacks those keys.
+                ' headers ignores the extra fields, and a line with fewer simply lacks those keys.
                 _rows(i).Add(_FieldNames(j), sa(j))
             Next
         Next
