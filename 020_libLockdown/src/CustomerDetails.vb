@@ -546,6 +546,7 @@ Public Class CustomerEntity
           If IsNumeric(Mid(_row.SSNString, I)) AndAlso IsLong.IsMatch(Mid(_row.SSNString, I)) Then
             _row.SSN = CLng(Mid(_row.SSNString, I))
             _row.SSNPrefix = TruncateStringForDB(_row, "SSNPrefix", Mid(_row.SSNString, 1, I - 1), False)
+            Exit For
           End If
         Next
       End If
