@@ -265,6 +265,7 @@ Public Class CustomerEntityList
                 If row.CustomerEntityID = value.CustomerEntityID Then
                     ' Rows.Remove takes the row out of the table rather than marking it Deleted.
                     Me._table.Rows.Remove(row)
+                    Remove = True
                     Exit For
                 End If
             Next
