@@ -127,8 +127,8 @@ Public Class CylaVelIO
             'parse wise DOB 20170212 format 
             Dim wiseDOB As String = rLine(WiseImportFormat.DOB).Trim(""""c).Trim
             ' DOB is set only for exactly 8 characters in yyyyMMdd form, e.g. 20170212 becomes
-            ' "02/12/2017". Otherwise it keeps the Date default. CDate reads the rebuilt string
-            ' using the current culture's date order.
+            ' 12 February 2017. Otherwise it keeps the Date default. The date is built from the
+            ' year, month and day parts directly, whatever the current culture's date order.
             If wiseDOB.Length = 8 Then
                 Dim strMonth As String
                 Dim strDay As String
@@ -137,7 +137,7 @@ Public Class CylaVelIO
                 strYear = wiseDOB.Substring(0, 4)
                 strMonth = wiseDOB.Substring(4, 2)
                 strDay = wiseDOB.Substring(6, 2)
-                .DOB = CDate(strMonth & "/" & strDay & "/" & strYear)
+                .DOB = New Date(CInt(strYear), CInt(strMonth), CInt(strDay))
             End If
 
             .Gender = rLine(WiseImportFormat.Gender).Trim(""""c).Trim
