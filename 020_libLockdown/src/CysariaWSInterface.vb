@@ -244,6 +244,7 @@ Public Class CysaRiaWSInterface
                     End If
 
 
+                    If Not response Is Nothing Then
                     For Each CysariaResponse As CysariaInmateService.LoadResponse In response
                         If ResidentsToBeSynced.Contains(CysariaResponse.InmateID) Then
                             ResidentsToBeSynced(CysariaResponse.InmateID) = True
@@ -261,6 +262,7 @@ Public Class CysaRiaWSInterface
                         End If
 
                     Next
+                    End If
                     EventLogEntry(Me.GetType(), "Cysaria WS Full Synced " & InmateArrayList.Length & " accounts.  There were " & count & " inmates marked as inactive due to restrictions.  " & LoadedCount & " failed to sync over at this time and will be marked to try again on the next sync.", EventLogType.Information)
                 Catch ex As Exception
                     EventLogEntry(Me.GetType(), ex.ToString, EventLogType.Error)
@@ -462,6 +464,7 @@ Public Class CysaRiaWSInterface
                         ' Once one response fails, later responses in the loop no longer store the
                         ' version.
                         Dim failedLoad As Boolean = False
+                        If Not loadResponses Is Nothing Then
                         For Each wsresponse In loadResponses
                             If wsresponse.InmateID = Resident.ResidentIDString Then
                                 inmateIsInCysaRia = True
@@ -483,6 +486,7 @@ Public Class CysaRiaWSInterface
                             End If
 
                         Next
+                        End If
                     End If
                 Else
                     inmateWS.Update(Globals.GlobalSettings.UserOptions.CysariaWSUserID, Globals.GlobalSettings.UserOptions.CysariaWSUserKey, nVendorInmate)
@@ -619,9 +623,9 @@ Public Class CysariaXML
                 _FileContents.Append("<PIN>" & Resident.PhonePassword & "</PIN>" & Chr(13) & Chr(10))
             End If
 
-            _FileContents.Append("<LAST-NAME>" & Resident.LastName & "</LAST-NAME>" & Chr(13) & Chr(10))
-            _FileContents.Append("<FIRST-NAME>" & Resident.FirstName & "</FIRST-NAME>" & Chr(13) & Chr(10))
-            _FileContents.Append("<MIDDLE-NAME>" & Resident.MiddleName & "</MIDDLE-NAME>" & Chr(13) & Chr(10))
+            _FileContents.Append("<LAST-NAME>" & System.Security.SecurityElement.Escape(Resident.LastName) & "</LAST-NAME>" & Chr(13) & Chr(10))
+            _FileContents.Append("<FIRST-NAME>" & System.Security.SecurityElement.Escape(Resident.FirstName) & "</FIRST-NAME>" & Chr(13) & Chr(10))
+            _FileContents.Append("<MIDDLE-NAME>" & System.Security.SecurityElement.Escape(Resident.MiddleName) & "</MIDDLE-NAME>" & Chr(13) & Chr(10))
             _FileContents.Append("<MAX-PANS>0</MAX-PANS>" & Chr(13) & Chr(10))
             If Resident.IsActive Then
                 _FileContents.Append("<DISPOSITION>ACTIVE</DISPOSITION>" & Chr(13) & Chr(10))

@@ -39,9 +39,9 @@ Public Class ICSKioskResidentExport
             _FileContents.Append("<TRANSACTION-ID>" & Date.Now.ToString("yyyyMMddhhmmssfff") & ResidentCounter.ToString & "</TRANSACTION-ID>" & vbCrLf)
             _FileContents.Append("<FACILITY-ID>" & GlobalSettings.UserOptions.ICSAgencyID("") & "</FACILITY-ID>" & vbCrLf)
             _FileContents.Append("<INMATE-ID>" & Resident.ResidentIDString & "</INMATE-ID>" & vbCrLf)
-            _FileContents.Append("<FIRST-NAME>" & Resident.FirstName & "</FIRST-NAME>" & vbCrLf)
-            _FileContents.Append("<MIDDLE-NAME>" & Resident.MiddleName & "</MIDDLE-NAME>" & vbCrLf)
-            _FileContents.Append("<LAST-NAME>" & Resident.LastName & "</LAST-NAME>" & vbCrLf)
+            _FileContents.Append("<FIRST-NAME>" & System.Security.SecurityElement.Escape(Resident.FirstName) & "</FIRST-NAME>" & vbCrLf)
+            _FileContents.Append("<MIDDLE-NAME>" & System.Security.SecurityElement.Escape(Resident.MiddleName) & "</MIDDLE-NAME>" & vbCrLf)
+            _FileContents.Append("<LAST-NAME>" & System.Security.SecurityElement.Escape(Resident.LastName) & "</LAST-NAME>" & vbCrLf)
             If Resident.IsActive Then
                 _FileContents.Append("<DISPOSITION>ACTIVE</DISPOSITION>" & vbCrLf)
             ElseIf Not Resident.IsActive Then
