@@ -134,7 +134,7 @@ Public Class DRABEVOCommissaryPhoneTimeExport
 												_RecordNumber.ToString.PadLeft(4, "0"c)
 												).ToString.PadRight(80, " "c)
 
-					RecordText = String.Concat(HeaderText, vbNewLine, RecordText, vbNewLine, FooterText)
+					RecordText = String.Concat(HeaderText, vbNewLine, RecordText, FooterText)
 					Dim ns As IO.Stream = Nothing
 					PEGeneric.CreatePendingExport(ns, RecordText, Path.Combine(_ExportFolder, DestinationFileName), False, "", False)
 				End If
