@@ -179,6 +179,7 @@ Public Class DSIOMSEvolutionDirect
                         ' Errors are collected so that one bad resident does not stop the rest.
                         ' They are logged together once the loop ends.
                         Errors &= ex.Message & vbNewLine
+                        If Not _FoundResidentArray.Contains(Resident.JCA) Then _FoundResidentArray.Add(Resident.JCA)
                     End Try
                 Next
             End If
@@ -340,8 +341,8 @@ Public Class DSIOMSEvolutionDirect
                 Resident.DBUpdate()
             End If
         End If
-        ' The resident is added to the found list only after saving succeeds. If saving throws,
-        ' the resident is not recorded.
+        ' The resident is added to the found list here only after saving succeeds. If saving
+        ' throws, Import records the resident in its error handler instead.
         _RecordsUpdated += 1
         _FoundResidentArray.Add(LineData.JCA)
     End Sub
