@@ -363,6 +363,14 @@ Public Class DSIResidentImport
                             entTmp.CloseEntity(Nothing)
                         End If
                     End If
+                ElseIf Not entTmp.IsActive And String.Concat(entTmp.Location1.Trim, _
+                                                             entTmp.Location2.Trim, _
+                                                             entTmp.Location3.Trim, _
+                                                             entTmp.Location4.Trim).Length > 0 Then
+
+                    ' An inactive resident who has housing again in the feed is reopened.
+                    entTmp.ReopenEntity(False, False)
+
                 End If
 
                 ' The entity is saved before the receipt is posted.
