@@ -33,9 +33,9 @@ Public Class DSIXMLResidentIO
 #End Region
 
     Protected Overrides Function ProcessImportLine(ByVal Line As String, ByVal LineNumber As Integer) As String
-        ' Lines are joined with no separator, so line breaks are dropped and the whole file is
+        ' Lines are joined with a line break between them, and the whole file is
         ' parsed only once AfterImport runs.
-        DSIXML &= Line
+        DSIXML &= Line & vbCrLf
     End Function
 
     Protected Overrides Function BeforeImport() As String
@@ -67,8 +67,8 @@ Public Class DSIXMLResidentIO
             Dim Suffix As String = ""
             Dim StateIDNumber As String = ""
             Dim LockdownFacilityName As String = ""
-            ' This placeholder stays when DOB is missing or not a date, and it is saved as the
-            ' birthday if other fields changed.
+            ' This placeholder stays when DOB is missing or not a date; for an existing resident
+            ' the stored birthday is kept instead.
             Dim DOB As DateTime = New DateTime(1800, 1, 1)
             Dim SSN As String = ""
             Dim Sex As String = ""
@@ -114,6 +114,7 @@ Public Class DSIXMLResidentIO
                     Entity.PrivilegeLevel = GlobalSettings.UserOptions.DefaultPrivilegeLevel()
                 End If
             End If
+            If Not Entity.IsNew AndAlso DOB = New DateTime(1800, 1, 1) Then DOB = Entity.Birthday
             ' Records are saved only when a compared field differs; unchanged residents are just
             ' recorded as found.
             If Entity.CompareInformationFields(StateIDNumber, , FirstName, MiddleName, LastName, Suffix, , DOB, , , , , , , SSN, , LockdownFacilityName, , , Sex) = False Then
