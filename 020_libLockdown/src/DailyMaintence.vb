@@ -920,10 +920,10 @@ Public Class DailyMaintence
                 EntityList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, restBill.PrimaryEntityID)
                 If EntityList.Count > 0 Then
                     RestEntity = EntityList.Item(0)
-                    ' Bills are written off once 30 or more days have passed since DateClosed.
-                    ' A resident closed 45 days ago is written off; one closed 29 days ago is
-                    ' kept.
-                    If Not DateTime.Now.Subtract(RestEntity.DateClosed).Days < 30 Then
+                    ' A released resident's bills are written off once 30 or more days have
+                    ' passed since DateClosed. A resident closed 45 days ago is written off; one
+                    ' closed 29 days ago, or still in custody, is kept.
+                    If Not RestEntity.IsActive AndAlso Not DateTime.Now.Subtract(RestEntity.DateClosed).Days < 30 Then
                         restBill.BillWriteoff(restBill, Nothing, "Written off because the resident was released more than 30 days ago.", DateNow, DateNow, "")
                     End If
                 End If

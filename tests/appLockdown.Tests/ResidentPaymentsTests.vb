@@ -50,6 +50,36 @@ Public Class ResidentPaymentsTests
     End Sub
 
     <Fact>
+    Public Sub TheDailyRunKeepsTheRestitutionDebtOfAResidentBookedInAgain()
+        Dim Fund As FinancialEntity = OpenSite.OpenEntity("RWF" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.SiteFund, 0)
+        Globals.GlobalSettings.LoadSiteFunds()
+        ' Released 40 days ago and booked in again today, he owes $40.00 restitution.
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("RWR" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 0)
+        Resident.CloseEntity()
+        Resident.DateClosed = Date.Today.AddDays(-40)
+        Resident.DBUpdate()
+        Resident.ReopenEntity()
+        Dim BillID As Long = Resident.BillInternal(Nothing, Fund, 4000, "Restitution", Transaction.BillTypeEnum.SalesFees, CInt(OpenSite.Bank.BankAccountID), 0, Date.Now, Date.Now)
+        Dim SavedWriteoff As Boolean = Globals.GlobalSettings.UserOptions.AutomaticRestitutionWriteoff
+        Dim SavedFund As Integer = Globals.GlobalSettings.UserOptions.WVRestitutionFundID
+        Globals.GlobalSettings.UserOptions.AutomaticRestitutionWriteoff = True
+        Globals.GlobalSettings.UserOptions.WVRestitutionFundID = CInt(Fund.EntityID)
+        Dim Window As New ScreenEntries
+        Try
+            Globals.GlobalSettings.System.LastDailyMaintenance = Date.Today.AddDays(-1)
+            Window.Watch(Sub() GetType(Form1).GetMethod("Form1_KeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Window.MainForm, {Window.MainForm, New KeyEventArgs(Keys.F4)}))
+            Assert.Equal(Date.Today, Globals.GlobalSettings.System.LastDailyMaintenance)
+            Dim Bills As New TransactionList
+            Bills.DBFind(True, TransactionList.DBFindEnum.TransactionByID, BillID)
+            Assert.Equal(0L, CLng(Bills(0).ClrAmount))
+        Finally
+            Globals.GlobalSettings.UserOptions.AutomaticRestitutionWriteoff = SavedWriteoff
+            Globals.GlobalSettings.UserOptions.WVRestitutionFundID = SavedFund
+            Window.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub APaymentPlanIsSavedForAReleasedResidentWithTheContactEnteredInItsDialog()
         Dim Fund As FinancialEntity = OpenSite.OpenEntity("PPF" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.SiteFund, 0)
         Dim Resident As FinancialEntity = OpenSite.OpenEntity("PPR" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 0)
