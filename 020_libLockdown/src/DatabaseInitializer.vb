@@ -642,7 +642,7 @@ Public Class DatabaseInitializer
         If fFoundUser Then
 
             If Site.IsTraining Then
-                oUsers.DBFind(UserList.DBFindEnum.AllActiveUsers, 0)
+                oUsers.DBFind(UserList.DBFindEnum.ByUserName, UserName)
             Else
                 oUsers.DBFind(UserList.DBFindEnum.ByUserName, UserName)
             End If
@@ -708,6 +708,8 @@ Public Class DatabaseInitializer
             For Each groupa As UserGroupAssignment In oUser.UserGroupAssignments
                 GroupAssgs = GroupAssgs & groupa.GroupAssignmentID & vbNewLine
             Next
+
+            fFoundUser = oUser.IsActive AndAlso oUser.IsGroupTemplate = False
 
             If fFoundUser Then
                 GlobalSettings.CurrentUser = oUser
