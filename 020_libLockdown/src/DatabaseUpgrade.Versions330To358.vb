@@ -87,11 +87,11 @@ Partial Public Class DatabaseUpgrade
         Database.SQLNonQueryNoTimeout(SQL)
 
         SQL = "ALTER TABLE dbo.ResidentProperty ADD " & _
-              "SignInSignatureGUID char(36) NOT NULL CONSTRAINT DF_ResidentProperty_SignInSignatureGUID DEFAULT " & System.Guid.Empty.ToString()
+              "SignInSignatureGUID char(36) NOT NULL CONSTRAINT DF_ResidentProperty_SignInSignatureGUID DEFAULT '" & System.Guid.Empty.ToString() & "'"
         Database.SQLNonQueryNoTimeout(SQL)
 
         SQL = "ALTER TABLE dbo.ResidentProperty ADD " & _
-              "SignOutSignatureGUID char(36) NOT NULL CONSTRAINT DF_ResidentProperty_SignOutSignatureGUID DEFAULT " & System.Guid.Empty.ToString()
+              "SignOutSignatureGUID char(36) NOT NULL CONSTRAINT DF_ResidentProperty_SignOutSignatureGUID DEFAULT '" & System.Guid.Empty.ToString() & "'"
         Database.SQLNonQueryNoTimeout(SQL)
 
     End Sub
@@ -557,7 +557,7 @@ Partial Public Class DatabaseUpgrade
             & "DatePosted datetime NOT NULL CONSTRAINT DF_PaymentPlans_DatePosted DEFAULT '1/1/1900', " _
             & "UserOpened int NOT NULL CONSTRAINT DF_PaymentPlans_UserOpened DEFAULT 0, " _
             & "EntityID int NOT NULL CONSTRAINT DF_PaymentPlans_EntityID DEFAULT 0, " _
-            & "AgreementFormGUID char(36) NOT NULL CONSTRAINT DF_PaymentPlans_AgreementFormGUID DEFAULT " & System.Guid.Empty.ToString() & ", " _
+            & "AgreementFormGUID char(36) NOT NULL CONSTRAINT DF_PaymentPlans_AgreementFormGUID DEFAULT '" & System.Guid.Empty.ToString() & "', " _
             & "DatePlanStart datetime NOT NULL CONSTRAINT DF_PaymentPlans_DatePlanStart DEFAULT '1/1/1900', " _
             & "Comment varchar(1000) NOT NULL CONSTRAINT DF_PaymentPlans_Comment DEFAULT '', " _
             & "PaymentAmount int NOT NULL CONSTRAINT DF_PaymentPlans_PaymentAmount DEFAULT 0, " _
@@ -591,7 +591,7 @@ Partial Public Class DatabaseUpgrade
             & "Action int NOT NULL CONSTRAINT DF_ResidentEvents_Action DEFAULT 0, " _
             & "UserID int NOT NULL CONSTRAINT DF_ResidentEvents_UserID DEFAULT 0, " _
             & "Comment varchar(1000) NOT NULL CONSTRAINT DF_ResidentEvents_Comment DEFAULT '', " _
-            & "DocGUID char(36) NOT NULL CONSTRAINT DF_ResidentEvents_DocGUID DEFAULT " & System.Guid.Empty.ToString() _
+            & "DocGUID char(36) NOT NULL CONSTRAINT DF_ResidentEvents_DocGUID DEFAULT '" & System.Guid.Empty.ToString() & "'" _
             & " ) " _
             & " ON [PRIMARY] "
         Database.SQLNonQueryNoTimeout(SQL)
@@ -662,13 +662,13 @@ Partial Public Class DatabaseUpgrade
         Dim SQL As String
 
         'add guid to payment plans (for transaction referencing)
-        SQL = "ALTER TABLE dbo.PaymentPlans ADD GUIDRef char(36) NOT NULL CONSTRAINT DF_PaymentPlans_GUIDRef DEFAULT " & System.Guid.Empty.ToString()
+        SQL = "ALTER TABLE dbo.PaymentPlans ADD GUIDRef char(36) NOT NULL CONSTRAINT DF_PaymentPlans_GUIDRef DEFAULT '" & System.Guid.Empty.ToString() & "'"
         Database.SQLNonQueryNoTimeout(SQL)
         'add guid to resident events (for transaction referencing)
-        SQL = "ALTER TABLE dbo.ResidentEvents ADD GUIDRef char(36) NOT NULL CONSTRAINT DF_ResidentEvents_GUIDRef DEFAULT " & System.Guid.Empty.ToString()
+        SQL = "ALTER TABLE dbo.ResidentEvents ADD GUIDRef char(36) NOT NULL CONSTRAINT DF_ResidentEvents_GUIDRef DEFAULT '" & System.Guid.Empty.ToString() & "'"
         Database.SQLNonQueryNoTimeout(SQL)
         'add guid to contacts (for transaction referencing)
-        SQL = "ALTER TABLE dbo.Contacts ADD GUIDRef char(36) NOT NULL CONSTRAINT DF_Contacts_GUIDRef DEFAULT " & System.Guid.Empty.ToString()
+        SQL = "ALTER TABLE dbo.Contacts ADD GUIDRef char(36) NOT NULL CONSTRAINT DF_Contacts_GUIDRef DEFAULT '" & System.Guid.Empty.ToString() & "'"
         Database.SQLNonQueryNoTimeout(SQL)
 
     End Sub

@@ -520,7 +520,7 @@ Partial Public Class DatabaseUpgrade
     Private Sub UpgradeVersion382DataStructure(ByRef Database As [clDatabase].Database)
         Dim Query As String = String.Empty
 
-        Query = "ALTER TABLE Invoices ADD GUID char(36) NOT NULL Default " & Guid.Empty.ToString()
+        Query = "ALTER TABLE Invoices ADD GUID char(36) NOT NULL Default '" & Guid.Empty.ToString() & "'"
 
         Database.SQLNonQueryNoTimeout(Query)
     End Sub
