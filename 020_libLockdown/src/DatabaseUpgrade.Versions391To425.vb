@@ -537,10 +537,11 @@ Partial Public Class DatabaseUpgrade
         Dim TransactionList As New TransactionList
         TransactionList.DBFind(True, TransactionList.DBFindEnum.AllACHsAndACHDeposits, 0)
         For Each Transaction As Transaction In TransactionList
-            ' The bank account ID is appended to PayableTo as text. For example, PayableTo "ABC"
-            ' with BankAccountID 12 becomes "ABC12", and a blank PayableTo becomes "12". Running
-            ' this step again appends the ID a second time.
-            Transaction.PayableTo = Transaction.PayableTo & Transaction.BankAccountID
+            ' A blank PayableTo is set to the bank account ID as text. For example, with
+            ' BankAccountID 12 a blank PayableTo becomes "12". Non-blank values are kept.
+            If String.IsNullOrEmpty(Transaction.PayableTo) Then
+                Transaction.PayableTo = Transaction.PayableTo & Transaction.BankAccountID
+            End If
             Transaction.DBUpdate()
         Next
 
