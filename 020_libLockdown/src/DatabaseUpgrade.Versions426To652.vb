@@ -486,11 +486,13 @@ Partial Public Class DatabaseUpgrade
             If trans.Count > 0 Then
                 trans.DBFind(True, TransactionList.DBFindEnum.ChildBillsDesc, trans(0).TransactionID)
 
-                Dim id As Integer = trans.Item(0).TransactionID
+                If trans.Count > 0 Then
+                    Dim id As Integer = trans.Item(0).TransactionID
 
-                ' The next export ID is one past the first child bill's TransactionID, e.g. 1500
-                ' gives 1501.
-                GlobalSettings.UserOptions.NextSyvoniaExportID = id + 1
+                    ' The next export ID is one past the first child bill's TransactionID, e.g. 1500
+                    ' gives 1501.
+                    GlobalSettings.UserOptions.NextSyvoniaExportID = id + 1
+                End If
             End If
 
             ' Set even when the invoice has no transaction. In that case NextSyvoniaExportID keeps
