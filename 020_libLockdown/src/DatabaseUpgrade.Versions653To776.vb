@@ -615,11 +615,17 @@ Partial Public Class DatabaseUpgrade
 
     ' FundGroups and both FundGroupID columns must exist before these foreign keys are added. The
     ' columns are nullable, so existing rows stay NULL and pass the key.
-    sSQL = "alter table entities add foreign key (FundGroupID) References FundGroups(FundGroupID)"
+    sSQL = "IF NOT EXISTS (SELECT * FROM sys.foreign_key_columns WHERE parent_object_id = OBJECT_ID(N'Entities') AND parent_column_id = COLUMNPROPERTY(OBJECT_ID(N'Entities'), 'FundGroupID', 'ColumnId') AND referenced_object_id = OBJECT_ID(N'FundGroups'))
+                begin
+	                alter table entities add foreign key (FundGroupID) References FundGroups(FundGroupID)
+                end"
 
     Database.SQLNonQuery(sSQL)
 
-    sSQL = "alter table FundSweepDetails add foreign key (FundGroupID) References FundGroups(FundGroupID)"
+    sSQL = "IF NOT EXISTS (SELECT * FROM sys.foreign_key_columns WHERE parent_object_id = OBJECT_ID(N'FundSweepDetails') AND parent_column_id = COLUMNPROPERTY(OBJECT_ID(N'FundSweepDetails'), 'FundGroupID', 'ColumnId') AND referenced_object_id = OBJECT_ID(N'FundGroups'))
+                begin
+	                alter table FundSweepDetails add foreign key (FundGroupID) References FundGroups(FundGroupID)
+                end"
 
     Database.SQLNonQuery(sSQL)
   End Sub
