@@ -672,20 +672,20 @@ Partial Public Class DatabaseUpgrade
     Private Sub UpgradeVersion899Data(ByVal Database As Database)
         Dim SQL As String
 
-        ' The duplicate IDs are captured before the update. After it, the originals also carry a
-        ' ForfeitureID above 0 and would match the same join. A transaction with a single detail
+        ' The duplicate IDs are captured before the update, since after it the originals also
+        ' carry a ForfeitureID above 0. A transaction with a single detail
         ' row has no match and is left alone.
         SQL = "DECLARE @DuplicateDetails TABLE (TransactionDetailID INTEGER)
 
         INSERT INTO @DuplicateDetails
         SELECT Dupe.TransactionDetailID FROM TransactionDetails Orig
         INNER JOIN TransactionDetails Dupe ON Orig.TransactionID = Dupe.TransactionID AND Orig.TransactionDetailID <> Dupe.TransactionDetailID
-        WHERE Dupe.ForfeitureID > 0
+        WHERE Dupe.ForfeitureID > 0 AND ISNULL(Orig.ForfeitureID, 0) <= 0
 
         UPDATE Orig SET ForfeitureID = Dupe.ForfeitureID
         FROM TransactionDetails Orig
         INNER JOIN TransactionDetails Dupe ON Orig.TransactionID = Dupe.TransactionID AND Orig.TransactionDetailID <> Dupe.TransactionDetailID
-        WHERE Dupe.ForfeitureID > 0
+        WHERE Dupe.ForfeitureID > 0 AND ISNULL(Orig.ForfeitureID, 0) <= 0
 
         DELETE FROM TransactionDetails WHERE TransactionDetailID IN (
 	        SELECT * FROM @DuplicateDetails
