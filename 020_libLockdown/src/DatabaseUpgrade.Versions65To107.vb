@@ -64,6 +64,8 @@ Partial Public Class DatabaseUpgrade
         Dim User As User
         Dim Users As New UserList
 
+        Users.DBFind(UserList.DBFindEnum.AllUsers, 0)
+
         ' Only users who already have Inventory receive the new inventory and customer
         ' permissions. Other users are not updated.
         For Each User In Users
@@ -141,6 +143,8 @@ Partial Public Class DatabaseUpgrade
     Public Sub UpgradeVersion74Data(ByRef Database As Database)
         Dim User As User
         Dim Users As New UserList
+
+        Users.DBFind(UserList.DBFindEnum.AllUsers, 0)
 
         ' ReorderPoints access is granted to users who can already edit products. Rights held by
         ' other users are left unchanged.
