@@ -464,6 +464,7 @@ Partial Public Class DatabaseUpgrade
 			' For active users and groups, ATMMoneyCount takes the same value as ATMManagement.
 			rsUser.SetSecurity(User.UserAccessFlag.ATMMoneyCount, rsUser.IsAllowed(User.UserAccessFlag.ATMManagement))
 		Next
+		rsUsers.DBUpdate()
     End Sub
 
 #End Region
@@ -556,6 +557,7 @@ Partial Public Class DatabaseUpgrade
 			' SavingsTransfers copies ReceiveMoney for every user and group.
 			rsUser.SetSecurity(User.UserAccessFlag.SavingsTransfers, rsUser.IsAllowed(User.UserAccessFlag.ReceiveMoney))
 		Next
+		rsUsers.DBUpdate()
     End Sub
 
 #End Region
