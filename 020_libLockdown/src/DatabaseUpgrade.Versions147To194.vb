@@ -615,6 +615,8 @@ Partial Public Class DatabaseUpgrade
         GlobalSettings.Database.SQLNonQueryNoTimeout(SqlQuery)
 
         SqlQuery = "ALTER TABLE InventoryProducts WITH CHECK ADD CONSTRAINT fk_Entities_InventoryProducts FOREIGN KEY (InventoryID)  REFERENCES Entities(EntityID)"
+        GlobalSettings.Database.SQLNonQueryNoTimeout(SqlQuery)
+
         ' Existing entities and transactions get 0 until UpgradeVersion190Data assigns the real
         ' inventory and customer.
         SqlQuery = "ALTER TABLE Entities ADD InventoryID int NOT NULL DEFAULT 0"
