@@ -135,7 +135,7 @@ Partial Public Class DatabaseUpgrade
     Private Sub UpgradeVersion244DataStructure(ByVal Database As clDatabase.Database)
         Dim sql As String
 
-        sql = "ALTER TABLE TransactionDetails ADD SignatureGuid char(36) NOT NULL Default " & System.Guid.Empty.ToString
+        sql = "ALTER TABLE TransactionDetails ADD SignatureGuid char(36) NOT NULL Default '" & System.Guid.Empty.ToString & "'"
         Database.SQLNonQueryNoTimeout(sql)
     End Sub
 
@@ -596,7 +596,7 @@ Partial Public Class DatabaseUpgrade
         sqlStr = "ALTER TABLE PendingCashLoads ADD Processed bit NOT NULL DEFAULT 0"
         Database.SQLNonQuery(sqlStr)
 
-        sqlStr = "ALTER TABLE PendingCashLoads ADD ItemGuid char(36) NOT NULL Default " & Guid.Empty.ToString()
+        sqlStr = "ALTER TABLE PendingCashLoads ADD ItemGuid char(36) NOT NULL Default '" & Guid.Empty.ToString() & "'"
         Database.SQLNonQuery(sqlStr)
     End Function
 
@@ -606,7 +606,7 @@ Partial Public Class DatabaseUpgrade
         sqlStr = "ALTER TABLE DebitReleases ADD CardHash varchar(100) NOT NULL Default ''"
         Database.SQLNonQuery(sqlStr)
 
-        sqlStr = "ALTER TABLE DebitReleases ADD LoadTransactionGUID char(36) NOT NULL Default " & Guid.Empty.ToString()
+        sqlStr = "ALTER TABLE DebitReleases ADD LoadTransactionGUID char(36) NOT NULL Default '" & Guid.Empty.ToString() & "'"
         Database.SQLNonQuery(sqlStr)
     End Function
 
