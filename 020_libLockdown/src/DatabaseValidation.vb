@@ -7,8 +7,7 @@ Imports System.Data.SqlClient
 Public Class DatabaseValidation
 
     ''' <summary>
-    ''' Never cleared, so a second ValidateDatabase call on the same instance checks every table
-    ''' twice.
+    ''' Cleared and refilled at the start of each ValidateDatabase call.
     ''' </summary>
     Public tableList As New List(Of Object)
 
@@ -20,6 +19,7 @@ Public Class DatabaseValidation
 
         ' Every table with an adapter must be listed here, or the adapter check below reports a
         ' line for it.
+        tableList.Clear()
         tableList.Add(New clDatabase.dsAccounts.AccountsDataTable)
         tableList.Add(New clDatabase.dsAutoOffsiteBackups.AutoOffsiteBackupsDataTable)
         tableList.Add(New clDatabase.dsKioskTransactionBondRelationships.KioskTransactionBondRelationshipsDataTable)
@@ -171,9 +171,9 @@ Public Class DatabaseValidation
 
 
                 _SqlConnection = GlobalSettings.Database.JoinConnection()
-                ' Filters by table name only. Tables of the same name in other database schemas
-                ' add their columns too.
-                Dim _Sql As New SqlCommand("SELECT COLUMN_NAME, DATA_TYPE, CHARACTER_MAXIMUM_LENGTH, NUMERIC_PRECISION, IS_NULLABLE FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = @C1", _SqlConnection)
+                ' Filters by table name and keeps only the table the unqualified name resolves to,
+                ' so tables of the same name in other database schemas are skipped.
+                Dim _Sql As New SqlCommand("SELECT COLUMN_NAME, DATA_TYPE, CHARACTER_MAXIMUM_LENGTH, NUMERIC_PRECISION, IS_NULLABLE FROM INFORMATION_SCHEMA.COLUMNS WHERE TABLE_NAME = @C1 AND OBJECT_ID(QUOTENAME(TABLE_SCHEMA) + '.' + QUOTENAME(TABLE_NAME)) = OBJECT_ID(@C1)", _SqlConnection)
 
                 ' Each table's query runs under the shared transaction. The Finally below commits
                 ' it even when the read fails.
