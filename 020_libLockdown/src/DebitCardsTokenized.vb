@@ -607,6 +607,7 @@ Public Class DebitCardsTokenized
             Dim DRListCredits As New DebitReleaseList
             Dim TransList As New TransactionList
             Dim DRUnclearedList As New DebitReleaseList
+            Dim MatchedReleases As New List(Of String)
 
             Dim Trans As Transaction
             Dim DR As DebitRelease
@@ -626,9 +627,15 @@ Public Class DebitCardsTokenized
                 End If
 
                 If DRUnclearedList.Count > 0 Then
-                    ' Only the first matching release for the card proxy is checked against this
-                    ' batch row.
+                    ' The first release for the card proxy not already matched to an earlier row
+                    ' of this batch is checked against this batch row.
                     DR = DRUnclearedList.Item(0)
+                    For Each DRItem As DebitRelease In DRUnclearedList
+                        If Not MatchedReleases.Contains(CStr(Transaction.Amount > 0) & ":" & CStr(DRItem.TransactionID)) Then
+                            DR = DRItem
+                            Exit For
+                        End If
+                    Next
 
                     TransList.DBFind(True, TransactionList.DBFindEnum.TransactionByID, DR.TransactionID)
                     If TransList.Count > 0 Then
@@ -643,6 +650,7 @@ Public Class DebitCardsTokenized
                             ' Both sides go through ProxyNameParsed, so the comparison is on the
                             ' parsed form, not the raw strings.
                             If DebitRelease.ProxyNameParsed(DR.ProxyName) = DebitRelease.ProxyNameParsed(Transaction.CardProxyNumber) Then
+                                MatchedReleases.Add(CStr(Transaction.Amount > 0) & ":" & CStr(DR.TransactionID))
                                 If Transaction.Amount > 0 Then
                                     DRList.AddRow(DR.DataRow)
                                 Else

@@ -395,4 +395,40 @@ Public Class DebitCardScreenTests
                        End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Two WR Loads of one resident's Caldenex card in a day: the day's ACH batch from the service
+    ''' (the card's two loads) clears each release, not the first one twice.
+    ''' </summary>
+    <Fact>
+    Public Sub CaldenexACHBatchClearsEachWorkReleaseLoadOfOneCard()
+        OnCaldenexSite(Sub(Tokenized, Group, Window, Messages)
+                           Dim Proxy As String = "CX" & Unique()
+                           Tokenized.Issue(Proxy)
+                           Dim r As FinancialEntity = Resident(6000)
+                           Dim Card As ResidentProperty = New ResidentPropertyList().NewResidentProperty
+                           Card.PropertyGroupID = Group.PropertyGroupID
+                           Card.ItemNumber = Proxy
+                           Card.ItemDescription = "Work release card"
+                           Card.IsActive = True
+                           Card.DBNew()
+                           Card.Assign(r.EntityID, Now, "")
+                           Window.OnDialog = Function(f) Noted(f, Messages)
+                           Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "WR Load"))
+                           Dim Screen As ucWRDebitCardLoad = Assert.IsType(Of ucWRDebitCardLoad)(Window.TopScreen())
+                           For Each Cents As Long In {2500, 1000}
+                               Invoke(Screen, "afResident_AccountSelected", r, True)
+                               MainWindowTests.Find(Of ucIntegerEdit)(Screen, "nmAmount").Value = Cents
+                               Window.Watch(Sub() MainWindowTests.Find(Of Button)(Screen, "cmdLoad").PerformClick())
+                           Next
+                           Assert.True(3500L = DebitCardsTokenized.GetCardBalanceLong(Proxy), String.Join(vbLf, Messages))
+
+                           Globals.GlobalSettings.UserOptions.LastRapidACHBatchDate = Today.AddDays(-1)
+                           DebitCardsTokenized.ProcessRapidACH()
+                           Dim Releases As New DebitReleaseList
+                           Releases.DBFind(True, DebitReleaseList.DBFindEnum.ByDatePostedAndEntityID, r.EntityID, Today.AddDays(-1), Today.AddDays(2))
+                           Assert.Equal(2, Releases.Count)
+                           Assert.All(Releases.Cast(Of DebitRelease), Sub(d) Assert.NotEqual(0L, d.ACHTransactionID))
+                       End Sub)
+    End Sub
+
 End Class
