@@ -370,10 +370,11 @@ Public Class DebitReleaseList
             For Each oDR In _table.Rows
                 If CType(oDR, dsDebitReleases.DebitReleasesRow).DebitReleaseID = value.DebitReleaseID Then
                     _table.Rows.Remove(oDR)
-                    Exit For
+                    Return True
                 End If
             Next
         End If
+        Return False
 
     End Function
 
