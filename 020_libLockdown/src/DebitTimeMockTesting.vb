@@ -70,12 +70,13 @@ Public Class DebitTimeMockTesting
 		' ResidentID and FilePath must be set first. A Nothing ResidentID throws here, outside the
 		' Try.
 		Me.FileName = System.IO.Path.Combine(Me.FilePath, "DebitTime" & ResidentID.ToString & ".txt")
-		' Errors are only logged. Export returns True whether or not the write succeeded.
+		' Errors are logged. Export returns False when the write fails.
 		Try
 			ExportTransLine()
 			Exportfile(Nothing)
 		Catch ex As Exception
 			EventLogEntry(Me.GetType, ex.Message, EventLogType.Error)
+			Return False
 		End Try
 		Return True
 	End Function
@@ -97,13 +98,15 @@ Public Class DebitTimeMockTesting
 		Dim FilesInShareFolder() As FileInfo = di.GetFiles("DebitTime" & ResidentID.ToString & ".txt")
 
 		For Each FoundFile In FilesInShareFolder
-			' A file that cannot be opened or parsed leaves the result at 0 without any error
-			' reaching the caller.
+			' A file that cannot be opened or parsed is logged and the error is passed on to the
+			' caller.
 			Try
 				Dim LocalDebitTime As New DebitTimeMockTesting()
 				LocalDebitTime.ImportFile(FileLockParameters.Lock, Nothing, FoundFile.FullName)
 				Balance = LocalDebitTime.Balance
 			Catch ex As Exception
+				EventLogEntry(Me.GetType, ex.Message, EventLogType.Error)
+				Throw
 
 			End Try
 		Next
@@ -177,6 +180,7 @@ Public Class DebitTimeMockTesting
 				Record = FileReader.ReadLine
 			End While
 		Catch ex As Exception
+			Throw
 		Finally
 			FileReader.Close()
 		End Try
