@@ -306,7 +306,7 @@ Public Class DeductionRuleList
         For Each row In _table.Rows
             If row.DeductionRuleID = value.DeductionRuleID Then
                 _table.Rows.Remove(row)
-                Exit For
+                Return True
             End If
         Next
     End Function
