@@ -175,6 +175,8 @@ Public Class SelvinixBondingAgencyBusinessRules
 
             Exporter.ExportFile(Nothing)
 
+        Else
+            If File.Exists(FileName) Then File.Delete(FileName)
         End If
 
     End Sub

@@ -199,6 +199,21 @@ Public Class ImportExportTests
         Assert.Contains("0012,ROE,RICHARD,Q,T,4321,03041990,6789", File.ReadAllLines(Written))
     End Sub
 
+    ''' <summary>
+    ''' The bonding agencies' business rules file: deleting the last rule and saving leaves no rule
+    ''' to load.
+    ''' </summary>
+    <Fact>
+    Public Sub SelvinixBusinessRulesSavedWithNoRuleLoadNone()
+        Globals.GlobalSettings.UserOptions.SelvinixBusinessRulesForAgenciesLocation = _Folder
+        Dim Rules As New SelvinixBondingAgencyBusinessRules
+        Rules.Add(New SelvinixBondingAgencyBusinessRule With {.RuleName = "FELONY", .CaseNumberPrefix = "F", .Priority = 1, .AgencyIDToAssign = 5})
+        Assert.Single(New SelvinixBondingAgencyBusinessRules().Rules)
+        Rules.Rules.RemoveAt(0)
+        Rules.SaveBusinessRules()
+        Assert.Empty(New SelvinixBondingAgencyBusinessRules().Rules)
+    End Sub
+
     <Fact>
     Public Sub MultipleCheckImportWritesTheLastCheckOfTheFile()
         Dim Entities As New FinancialEntityList
