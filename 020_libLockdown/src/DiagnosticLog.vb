@@ -57,6 +57,7 @@ Public Class DiagnosticLog
     End Sub
 
     Public Sub WriteEntry(Message As String)
+        SyncLock _WriteLock
         Try
             ' Global Setting to toggle logging on global basis the application.  Not any more.  Leave it here for backwards compatibility.
             If Not _UseLogOption OrElse GlobalSettings.UserOptions.DebugLogEnabled Then
@@ -115,6 +116,7 @@ Public Class DiagnosticLog
                 ' Can't write to the log.
             End Try
         End Try
+        End SyncLock
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -186,4 +188,5 @@ Public Class DiagnosticLog
     ' Handles for the log file.
     Private _streamExport As FileStream
     Private _rdrExport As StreamWriter
+    Private ReadOnly _WriteLock As New Object()
 End Class
