@@ -10,7 +10,7 @@ Public Class DisbursementType
         DueToCounty
     End Enum
 
-    Public Const MaxType As Integer = 3
+    Public Const MaxType As Integer = 4
 
     Public Function DisplayDisbursementTypeSelect(ByVal Type As DisbursementTypeEnum) As String
         Select Case Type
