@@ -107,7 +107,7 @@ Public Class EISJMSInterface
                     zResident.Location4 = String.Concat(ParsedLine.Cell, " ", ParsedLine.Bed).Trim
 
                     zResident.EntityGroup = FinancialEntity.EntityGroupEnum.Resident
-                    If IsDate(ParsedLine.DOB) Then
+                    If ParsedLine.DOB <> New Date(1800, 1, 1) Then
                         zResident.Birthday = ParsedLine.DOB
                     End If
 
