@@ -60,12 +60,24 @@ Public Class EMail
         objService = ServiceWrappers.GetAlvoZaKioskSVC()
 
         bSucceeded = objService.TFNotification(GlobalSettings.UserOptions.AlvoZaKioskServiceToken, EmailTo, Subject, Body, IsBodyHTML, EmailFrom)
+
+        If bSucceeded = False Then
+            Throw New InvalidOperationException("The notification could not be sent.")
+        End If
     End Sub
 
     Public Shared Sub SendMailTFAttachments(ByVal EmailTo As String, ByVal Subject As String, ByVal Body As String, ByVal Attachments() As String)
         ' Login and SSL are always on here, and the sender address is the SMTP user name.
-        Dim objEmailer As New EMail(GlobalSettings.UserOptions.TFEmailServer, GlobalSettings.UserOptions.EmailUsername, GlobalSettings.UserOptions.EmailPassword, GlobalSettings.UserOptions.TFEmailPort, True, True, EmailTo, GlobalSettings.UserOptions.EmailUsername)
+        Using objEmailer As New EMail(GlobalSettings.UserOptions.TFEmailServer, GlobalSettings.UserOptions.EmailUsername, GlobalSettings.UserOptions.EmailPassword, GlobalSettings.UserOptions.TFEmailPort, True, True, EmailTo, GlobalSettings.UserOptions.EmailUsername)
 
-        objEmailer.Send(Subject, Body, Attachments, False)
+            objEmailer.Send(Subject, Body, Attachments, False)
+        End Using
+    End Sub
+
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso _Sender IsNot Nothing Then
+            _Sender.Dispose()
+        End If
+        MyBase.Dispose(disposing)
     End Sub
 End Class
