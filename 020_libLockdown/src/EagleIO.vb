@@ -91,6 +91,7 @@ Public Class EagleIO
                 _Warnings &= AfterImport()
                 db.CommitTransaction()
             Catch ex As Exception
+                cn.Close()
                 db.RollbackTransaction()
                 Throw ex.GetBaseException
             End Try
@@ -109,7 +110,7 @@ Public Class EagleIO
         Dim Balancesok As Boolean = True
         Dim ConnectionString As String = "DSN=TrustFund;SourceType=DBF;Exclusive=No"
         Dim cn As New OdbcConnection(ConnectionString)
-        Dim cmd As New OdbcCommand("SELECT lname, fname, mname, other_id, arrest_no,cell, bunk, birthdate, acct_bal FROM arrests WHERE final_rlse = .F.")
+        Dim cmd As New OdbcCommand(If(GlobalSettings.UserOptions.UseEagleSONumber, "SELECT lname, fname, mname, so_no, arrest_no,cell, bunk, birthdate, acct_bal FROM arrests WHERE final_rlse = .F.", "SELECT lname, fname, mname, other_id, arrest_no,cell, bunk, birthdate, acct_bal FROM arrests WHERE final_rlse = .F."))
         cmd.Connection = cn
         cmd.CommandType = CommandType.Text
         Dim da As New OdbcDataAdapter(cmd)
@@ -128,6 +129,7 @@ Public Class EagleIO
 
             End Try
         End Try
+        If Not ImportOK Then Return False
         Try
             i = 0
             For Each dr In ds.Tables(0).Rows
@@ -143,6 +145,8 @@ Public Class EagleIO
         Catch ex As Exception
             Balancesok = False
             Throw
+        Finally
+            cn.Close()
         End Try
         Return Balancesok
     End Function
@@ -237,7 +241,9 @@ Public Class EagleIO
         If GlobalSettings.UserOptions.SwapGoldenEagleIDs Then
             fel.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, CStr(row.Item(EagleFormat.BookingID)).Trim)
         Else
-            fel.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, CStr(row.Item(EagleFormat.ID)).Trim)
+            Dim rowID As String = DBToString(row.Item(EagleFormat.ID))
+            If rowID.Length = 0 Then rowID = DBToString(row.Item(EagleFormat.BookingID))
+            fel.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, rowID.Trim)
         End If
         If fel.Count > 0 Then
             ' Compares cents to the feed dollars times 100, for example 12.34 against 1234.

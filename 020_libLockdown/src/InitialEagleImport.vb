@@ -73,6 +73,7 @@ Public Class InitialEagleImport
                 _Warnings &= Me.AfterImport()
                 db.CommitTransaction()
             Catch ex As Exception
+                Conn.Close()
                 db.RollbackTransaction()
                 ' Rethrows the innermost exception so the caller sees the root cause rather than a
                 ' wrapper.
