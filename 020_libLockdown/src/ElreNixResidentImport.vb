@@ -63,11 +63,11 @@ Public Class ElreNixResidentImport
                 ' Birthday and phone password are set only while the password is still 0. An
                 ' existing password, and the birthday it came from, are never overwritten. For
                 ' example, a birth year of 1985 gives password 1985.
-                If IsDate(ParseLine.DateofBirth) AndAlso Resident.PhonePassword = 0 Then
+                If IsDate(ParseLine.DateofBirth) AndAlso ParseLine.DateofBirth <> Date.MinValue AndAlso Resident.PhonePassword = 0 Then
                     Resident.Birthday = ParseLine.DateofBirth
                     Resident.PhonePassword = Resident.Birthday.Year
                 End If
-                If IsDate(ParseLine.ArrestDate) Then
+                If IsDate(ParseLine.ArrestDate) AndAlso ParseLine.ArrestDate <> Date.MinValue Then
                     Resident.BookInDate = ParseLine.ArrestDate
                 End If
                 ' The resident is saved before the contact so that EntityID is set when it is
