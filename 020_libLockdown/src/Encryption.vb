@@ -297,7 +297,7 @@ Public Class Encryption
             Return Convert.ToBase64String(ms.ToArray)
 
         Catch ex As Exception
-            Return ex.Message
+            Return String.Empty
         End Try
     End Function
 
@@ -321,7 +321,7 @@ Public Class Encryption
             Return enc.GetString(ms.ToArray)
 
         Catch ex As Exception
-            Return ex.Message
+            Return String.Empty
         End Try
     End Function
 
