@@ -369,7 +369,12 @@ Public Class EntityHistoryList
     Public Overrides Sub Add(ByVal value As EntityHistory)
         ' The type check is exact, so a subclass of EntityHistory is rejected.
         If value.GetType Is GetType(EntityHistory) Then
-            _table.AddEntityHistoryRow(CType(value.DataRow, dsEntityHistory.EntityHistoryRow))
+            Dim row As dsEntityHistory.EntityHistoryRow = CType(value.DataRow, dsEntityHistory.EntityHistoryRow)
+            If row.Table IsNot _table Then
+                _table.ImportRow(row)
+            ElseIf row.RowState = DataRowState.Detached Then
+                _table.AddEntityHistoryRow(row)
+            End If
         Else
             Throw New Exception("Bad data type")
         End If
@@ -399,9 +404,10 @@ Public Class EntityHistoryList
                 _table.Rows.Remove(row)
 
                 'only ONE row can exist, so if we found and deleted it, we can exit
-                Exit For
+                Return True
             End If
         Next
+        Return False
     End Function
 
     Public Overrides Function GetEnumerator() As System.Collections.Generic.IEnumerator(Of EntityHistory)
