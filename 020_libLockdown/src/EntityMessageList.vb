@@ -195,10 +195,11 @@ Public Class EntityMessageList
                 ' Rows.Remove takes the row out of the table without leaving it in the Deleted
                 ' state.
                 _table.Rows.Remove(row)
-                Exit For
+                Return True
             End If
         Next
 
+        Return False
     End Function
 
     Public Overrides Function GetEnumerator() As System.Collections.Generic.IEnumerator(Of EntityMessage)
