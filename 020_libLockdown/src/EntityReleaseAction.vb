@@ -292,8 +292,8 @@ Public Class EntityReleaseAction
             ' Now Add the Conditions
             xmlWriter.WriteStartElement("Conditions")
             ' Each condition is built as text and written raw, so the writer does not escape it.
-            ' Values must already be valid attribute text with no quote, ampersand or angle
-            ' bracket.
+            ' Property names, match values and date text are escaped before they are
+            ' appended.
             For Each releaseCondition As ReleaseActionCondition In ReleaseConditions
                 ' ConditionType sets these flags below, and they decide which optional attributes
                 ' are written.
@@ -333,7 +333,7 @@ Public Class EntityReleaseAction
                 ' attribute out.
                 If releaseCondition.PropertyName.Length > 0 Then
                     relConditionsSB.Append(" PropertyName=""")
-                    relConditionsSB.Append(releaseCondition.PropertyName)
+                    relConditionsSB.Append(System.Security.SecurityElement.Escape(releaseCondition.PropertyName))
                     relConditionsSB.Append("""")
                 End If
 
@@ -381,7 +381,7 @@ Public Class EntityReleaseAction
                 If strMatchValue Then
                     If releaseCondition.MatchValues.Length > 0 Then
                         relConditionsSB.Append(" MatchValues=""")
-                        relConditionsSB.Append(releaseCondition.MatchValues)
+                        relConditionsSB.Append(System.Security.SecurityElement.Escape(releaseCondition.MatchValues))
                         relConditionsSB.Append("""")
                     End If
                 End If
@@ -415,7 +415,7 @@ Public Class EntityReleaseAction
                 If strDateTimespan Then
                     If releaseCondition.DateTimespan.Length > 0 Then
                         relConditionsSB.Append(" StartTimeSpan=""")
-                        relConditionsSB.Append(releaseCondition.DateTimespan)
+                        relConditionsSB.Append(System.Security.SecurityElement.Escape(releaseCondition.DateTimespan))
                         relConditionsSB.Append("""")
                     End If
                 End If
@@ -423,7 +423,7 @@ Public Class EntityReleaseAction
                 If strBaseDate Then
                     If releaseCondition.BaseDate.Length > 0 Then
                         relConditionsSB.Append(" BaseDate=""")
-                        relConditionsSB.Append(releaseCondition.BaseDate)
+                        relConditionsSB.Append(System.Security.SecurityElement.Escape(releaseCondition.BaseDate))
                         relConditionsSB.Append("""")
                     End If
                 End If
