@@ -194,11 +194,12 @@ Public Class EntitySetAssignmentList
         For Each row In _table.Rows
             ' Matching is by ID. Rows that are added but not yet saved still have distinct
             ' negative IDs.
-            If row.EntitySetAssignmentID = value.EntitySetAssignmentID Then
-                _table.Rows.Remove(row)
-                Exit For
+            If row.RowState <> DataRowState.Deleted AndAlso row.EntitySetAssignmentID = value.EntitySetAssignmentID Then
+                row.Delete()
+                Return True
             End If
         Next
+        Return False
     End Function
     Public Overrides Function GetEnumerator() As System.Collections.Generic.IEnumerator(Of EntitySetAssignment)
         Return New EntitySetAssignmentsEnumerator(_table, Me, _sCurrentFilter, _sCurrentSort, False)
