@@ -122,7 +122,7 @@ Public Class EntitySetList
         For Each row In _table.Rows
             If row.EntitySetID = value.EntitySetID Then
                 _table.Rows.Remove(row)
-                Exit For
+                Return True
             End If
         Next
     End Function
