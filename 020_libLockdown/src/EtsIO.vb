@@ -102,7 +102,7 @@ Public Class EtsIO
             .Location1 = parsedLine.Unit.Trim
             .Location2 = parsedLine.Room.Trim
             .EntityGroup = FinancialEntity.EntityGroupEnum.Resident
-            If IsDate(parsedLine.DOB) Then .Birthday = parsedLine.DOB
+            If parsedLine.DOB <> DateTime.MinValue Then .Birthday = parsedLine.DOB
             ' Only codes 1 to 5 are mapped. Other numbers or non-numeric text leave EthnicCode
             ' unchanged.
             If IsNumeric(parsedLine.EthnicGroup) Then
