@@ -57,10 +57,10 @@ Public Class EvtaTixFilePrintResidents
 
                 Dim Imported As ImportLine = ParseImportLine(Line)
 
-                If Not IsNumeric(Imported.Balance) Then Throw New Exception("Line " & LineNumber.ToString & " has a non-numeric balance.")
-                If Not IsNumeric(Imported.MemoBalance) Then Throw New Exception("Line " & LineNumber.ToString & " has a non-numeric balance.")
-                If Not IsNumeric(Imported.VoluntarySavingsBalance) Then Throw New Exception("Line " & LineNumber.ToString & " has a non-numeric balance.")
-                If Not IsNumeric(Imported.MandatorySavingsBalance) Then Throw New Exception("Line " & LineNumber.ToString & " has a non-numeric balance.")
+                If Not IsNumeric(Line.Substring(EvtaTixResidentFormat.BALANCE_Start, EvtaTixResidentFormat.BALANCE_Length)) Then Throw New Exception("Line " & LineNumber.ToString & " has a non-numeric balance.")
+                If Not IsNumeric(Line.Substring(EvtaTixResidentFormat.Memo_BALANCE_Start, EvtaTixResidentFormat.Memo_BALANCE_Length)) Then Throw New Exception("Line " & LineNumber.ToString & " has a non-numeric balance.")
+                If Not IsNumeric(Line.Substring(EvtaTixResidentFormat.Voluntary_Savings_BALANCE_Start, EvtaTixResidentFormat.Voluntary_Savings_BALANCE_Length)) Then Throw New Exception("Line " & LineNumber.ToString & " has a non-numeric balance.")
+                If Not IsNumeric(Line.Substring(EvtaTixResidentFormat.Mandatory_Savings_BALANCE_Start, EvtaTixResidentFormat.Mandatory_Savings_BALANCE_Length)) Then Throw New Exception("Line " & LineNumber.ToString & " has a non-numeric balance.")
 
                 ' The list is shared across lines, and the first match on the ID is used.
                 _Residents.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, Imported.ID.Trim)
@@ -201,8 +201,8 @@ Public Class EvtaTixFilePrintResidents
         ' dropped. Leading spaces in the column make the last name empty.
         NewLine.LastName = NameParts(0)
         If NameParts.Length > 1 Then NewLine.FirstName = NameParts(1)
-        ' A blank or non-numeric balance reads as 0, so any existing balance on that account is
-        ' billed to the fund as debt.
+        ' A blank or non-numeric balance reads as 0 here; the caller rejects such a line before
+        ' posting anything.
         If IsNumeric(Line.Substring(EvtaTixResidentFormat.BALANCE_Start, EvtaTixResidentFormat.BALANCE_Length)) Then
             NewLine.Balance = Line.Substring(EvtaTixResidentFormat.BALANCE_Start, EvtaTixResidentFormat.BALANCE_Length)
         Else

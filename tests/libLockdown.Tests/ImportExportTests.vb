@@ -170,6 +170,34 @@ Public Class ImportExportTests
     End Sub
 
     <Fact>
+    Public Sub EvtaTixConversionLeavesTheMoneyOfALineWithABlankBalance()
+        Dim Funds As New FinancialEntityList
+        Dim Fund As FinancialEntity = Funds.NewEntity
+        Fund.EntityGroup = FinancialEntity.EntityGroupEnum.SiteFund
+        Fund.Name = "OLD DEBT"
+        Fund.LastName = "OLD DEBT"
+        Fund.OpenEntity(Globals.GlobalSettings.Database, 0, Transaction.AddTypeEnum.Cash, "")
+        If Globals.GlobalSettings.SavingsCashDrawer Is Nothing Then Globals.GlobalSettings.SavingsCashDrawer = Globals.GlobalSettings.CashDrawer
+        ' The report's columns: ID at 5, name at 14, then balance, memo, voluntary and mandatory
+        ' savings, 12 characters each from 55.
+        Dim Head As String = "     07301    " & "EVANS, TOM".PadRight(32) & Space(9)
+        Dim Savings As String = "0.00".PadLeft(12) & "0.00".PadLeft(12) & "0.00".PadLeft(12)
+        Dim FileName As String = Path.Combine(_Folder, "evtatix.txt")
+
+        File.WriteAllLines(FileName, {(Head & "20.00".PadLeft(12) & Savings).PadRight(132)})
+        Dim First As New EvtaTixFilePrintResidents With {.Fund = Fund, .FileName = FileName}
+        First.Import()
+        ' The next report prints no balance for him.
+        File.WriteAllLines(FileName, {(Head & Space(12) & Savings).PadRight(132)})
+        Dim Blank As New EvtaTixFilePrintResidents With {.Fund = Fund, .FileName = FileName}
+        Assert.ThrowsAny(Of Exception)(Sub() Blank.Import())
+
+        Dim Residents As New FinancialEntityList
+        Residents.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, "7301")
+        Assert.Equal(2000L, CLng(Residents(0).GetPrimaryAccountBalance))
+    End Sub
+
+    <Fact>
     Public Sub PhoneRosterExportWritesOneLineEachResident()
         Dim db As clDatabase.Database = Globals.GlobalSettings.Database
         Globals.GlobalSettings.UserOptions.ICSEnforcerExportPath = _Folder
