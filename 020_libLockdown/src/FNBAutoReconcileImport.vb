@@ -64,7 +64,7 @@ Public Class FNBAutoReconcileImport
             ' against M/d/yyyy with invariant culture. Any failure leaves ValidDate False, and the
             ' line clears nothing.
             Try
-                Value = DateTime.ParseExact(item.ReconcileDate, "M/d/yyyy", System.Globalization.DateTimeFormatInfo.InvariantInfo)
+                Value = DateTime.ParseExact(item.ReconcileDate.ToString("M/d/yyyy", System.Globalization.DateTimeFormatInfo.InvariantInfo), "M/d/yyyy", System.Globalization.DateTimeFormatInfo.InvariantInfo)
 
                 ValidDate = True
             Catch ex As Exception
@@ -135,11 +135,11 @@ Public Class FNBAutoReconcileImport
 
 
                             End If
-                                If Match = False Then
-                                    EventLogEntry(Me.GetType, "Transaction amount from bank does not match Lockdown.  It has been skipped: " & _Transactions.Item(0).CheckNumber, EventLogType.Warning)
-                                End If
                             End If
                         Next
+                        If Match = False Then
+                            EventLogEntry(Me.GetType, "Transaction amount from bank does not match Lockdown.  It has been skipped: " & item.CheckNumber, EventLogType.Warning)
+                        End If
                 End If
             End If
 
@@ -178,7 +178,7 @@ Public Class FNBAutoReconcileImport
         End If
 
         ParsedLine.Payee = Pieces(FNBReconcileFields.Payee).Trim
-        ParsedLine.ReconcileDate = Pieces(FNBReconcileFields.ReconcileDate).Trim
+        ParsedLine.ReconcileDate = DateTime.Parse(Pieces(FNBReconcileFields.ReconcileDate).Trim, System.Globalization.DateTimeFormatInfo.InvariantInfo)
         Return ParsedLine
 
     End Function
