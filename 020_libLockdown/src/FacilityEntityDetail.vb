@@ -82,11 +82,11 @@ Public Class FacilityEntityDetail
     End Property
 
     Protected Overrides Sub Validate()
-        If _row.EntityID <= 1 Then
+        If _row.EntityID <= 0 Then
             Throw New TFValidationException("An Entity must be specified.")
         End If
 
-        If _row.FacilityID <= 1 Then
+        If _row.FacilityID <= 0 Then
             Throw New TFValidationException("A Facility must be specified.")
         End If
     End Sub
