@@ -203,10 +203,11 @@ Public Class FacilityEntityDetailList
                 _table.Rows.Remove(oFound)
                 ' Stops right after removal because the For Each cannot continue over a changed
                 ' collection.
-                Exit For
+                Return True
             End If
         Next
 
+        Return False
     End Function
 
     Public Overrides Function GetEnumerator() As System.Collections.Generic.IEnumerator(Of FacilityEntityDetail)
