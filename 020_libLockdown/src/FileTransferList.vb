@@ -170,6 +170,7 @@ Public Class FileTransferList
         If found Then
             _table.Rows.Remove(dr)
         End If
+        Return found
     End Function
 
 #End Region 'Methods
