@@ -283,12 +283,13 @@ Partial Public Class FinancialEntity
         Dim Counter As Integer
         Dim AccountList As AccountList
         Dim QtyOrdered As Integer
+        Dim cacheOwned As Boolean = False
 
         Try
             Globals.GlobalSettings.Database.JoinTransaction()
             ' With InvoiceAccountCache on, all accounts are held in a global cache while the order
             ' posts. A cache already present means another finalize has not finished, so this one
-            ' stops rather than share it. Every exit must clear the cache.
+            ' stops rather than share it. Every exit must clear a cache this call set.
             If GlobalSettings.UserOptions.InvoiceAccountCache = True Then
                 If GlobalSettings.AccountCache IsNot Nothing Then
                     Throw New ApplicationException("AccountCache Concurrency problem.")
@@ -296,6 +297,7 @@ Partial Public Class FinancialEntity
                     AccountList = New AccountList
                     AccountList.DBFind(True, AccountList.DBFindEnum.All, 0)
                     GlobalSettings.AccountCache = AccountList
+                    cacheOwned = True
                 End If
             End If
 
@@ -371,10 +373,9 @@ Partial Public Class FinancialEntity
                                     TransactionList.DBFind(False, TransactionList.DBFindEnum.CustomerInvoiceMostRecentByInvoiceID, CustomerOrder.PrimaryEntityID, creditDetail.CreditReference)
                                     originalTransaction = TransactionList.FindByInvoiceID(creditDetail.CreditReference)
                                 End If
-                                ' Each call overwrites reversalProcessed, so only the result for
-                                ' the last resident line checked decides whether the credit reason
-                                ' pass below runs.
-                                reversalProcessed = ProcessCreditCountReversals(CustomerOrder, creditDetail, GlobalSettings.AllProducts.Find(ProductList.FindEnum.ByProductID, creditDetail.ProductID), InventoryLocation, originalTransaction, CreditReversalTypes.CheckForInventoryCount)
+                                ' Any resident line reversed here keeps reversalProcessed True,
+                                ' so the credit reason pass below does not run.
+                                reversalProcessed = ProcessCreditCountReversals(CustomerOrder, creditDetail, GlobalSettings.AllProducts.Find(ProductList.FindEnum.ByProductID, creditDetail.ProductID), InventoryLocation, originalTransaction, CreditReversalTypes.CheckForInventoryCount) OrElse reversalProcessed
                             End If
                         Next
                     End If
@@ -423,8 +424,11 @@ Partial Public Class FinancialEntity
 
             Globals.GlobalSettings.Database.CommitTransaction()
         Catch ex As Exception
-            ' Cleared on failure so the next finalize does not find a stale cache and throw.
-            GlobalSettings.AccountCache = Nothing
+            ' A cache this call set is cleared on failure so the next finalize does not find a
+            ' stale cache and throw.
+            If cacheOwned Then
+                GlobalSettings.AccountCache = Nothing
+            End If
             Globals.GlobalSettings.Database.RollbackTransaction()
             Throw
         End Try
@@ -620,6 +624,7 @@ Partial Public Class FinancialEntity
                     Select Case CreditReversalType
                         Case CreditReversalTypes.CheckForInventoryCount
                             AdjustmentQty = qtyOnHand * -1
+                            LineItemTotal = CreditProduct.GetAverageCost(Nothing, InventoryLocation, Now()) * AdjustmentQty
                         Case Else
                             If Product IsNot Nothing Then
                                 Throw New Exception("Credit cannot be processed until all backorders are filled for " & Product.OrderCode & "-" & Product.ShortDescription)

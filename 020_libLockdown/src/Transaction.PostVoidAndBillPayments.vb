@@ -700,7 +700,7 @@ Partial Public Class Transaction
             GlobalSettings.Database.RollbackTransaction()
             Throw
         Finally
-            GlobalSettings.AccountCache = Nothing
+            If GlobalSettings.AccountCache Is o_AccountList Then GlobalSettings.AccountCache = Nothing
         End Try
     End Function
 
