@@ -129,7 +129,7 @@ Partial Public Class FinancialEntity
                 If GUIDReference.Length > 0 Then InvoiceTrans.GUIDReference = GUIDReference
                 InvoiceTrans.IsPosted = True
                 InvoiceTrans.DateWritten = DateWritten
-                InvoiceTrans.DatePosted = DateWritten
+                InvoiceTrans.DatePosted = DatePosted
                 InvoiceTrans.DBNew()
                 InvoiceTrans.Post()
 
@@ -254,14 +254,17 @@ InvoiceHandheldOrders(Database, IsOnsite, "", "", BankAccount, CustomerSiteID)
                     Throw New Exception("Could not update balances Generic LANDAVEL template file not found at " & GenericResidentTemplateFile.FullName)
                 End If
                 Dim fs As New FileStream(GenericResidentTemplateFile.FullName, FileMode.Open)
+                Try
                 Dim rt As New GenericImport.ResidentTemplateImporter
                 ' The last-import marker is reset before every parse of the template.
                 GlobalSettings.UserOptions.GenericJMSWSLastImport = #1/1/1900#
                 Dim ri As GenericImport.ResidentImport = rt.Parse(fs, False)
                 ri.Import()
+                Finally
                 If fs IsNot Nothing Then
                     fs.Close()
                 End If
+                End Try
             End If
         End If
     End Sub
@@ -338,7 +341,7 @@ InvoiceHandheldOrders(Database, IsOnsite, "", "", BankAccount, CustomerSiteID)
         End If
         If PostOnlyItemsRestriction IsNot Nothing Then
             ' This global option carries the items restriction into the invoicing calls. It is
-            ' cleared again after posting completes.
+            ' cleared again when posting ends.
             GlobalSettings.UserOptions.PostingRestrictionID = PostOnlyItemsRestriction.RestrictionID
         End If
 
@@ -380,14 +383,14 @@ InvoiceHandheldOrders(Database, IsOnsite, "", "", BankAccount, CustomerSiteID)
                             ' "products.csv".
                             If String.Compare(FileName, "products.csv", True) = 0 Then ProductFile = FileName
                         ElseIf GlobalSettings.UserOptions.DefaultExportFormat = TFOrderIO.OrderFormatEnum.XLSFormat Then
-                            If String.Compare(FileName, "products.xls", False) <> 0 Then ProductFile = FileName
+                            If String.Compare(FileName, "products.xls", False) = 0 Then ProductFile = FileName
                         ElseIf GlobalSettings.UserOptions.DefaultExportFormat = TFOrderIO.OrderFormatEnum.Cashless Then
                             If String.Compare(FileName, "customeritems.txt", True) = 0 Then
                                 ProductFile = FileName
                                 IsCashless = True
                             End If
                         Else
-                            If String.Compare(FileName, "menu.txt", False) <> 0 Then ProductFile = FileName
+                            If String.Compare(FileName, "menu.txt", False) = 0 Then ProductFile = FileName
                         End If
                         ' This runs once per downloaded file, not once per run. A failure is
                         ' logged and does not affect the product import. A single facility reads
@@ -481,6 +484,7 @@ InvoiceHandheldOrders(Database, IsOnsite, "", "", BankAccount, CustomerSiteID)
         ' Each bank account is invoiced offsite first, then onsite. An EmptyOrderPostingException
         ' only means that combination had nothing to post, so it is swallowed. Any other exception
         ' stops the remaining accounts.
+        Try
         For Each BankAcct As BankAccount In BankAccounts
 
 
@@ -563,7 +567,7 @@ InvoiceHandheldOrders(Database, IsOnsite, "", "", BankAccount, CustomerSiteID)
                                 Restrictions.dbfind(RestrictionList.DBFindEnum.ByID, GlobalSettings.UserOptions.OnsiteInvExportRestrictionID)
                                 If Restrictions.Count > 0 Then
                                     Restriction = Restrictions.Item(0)
-                                    CoreCreditsInvoiceID = OnsiteFund.Invoice(GlobalSettings.Database, String.Empty, IsCredit, DateTime.Now, DateTime.Now, OnsiteTestReference & "C", True, False, Fund.EntityID, True, Nothing, Restriction, 0, BankAcct.BankAccountID, False, True, PostingID, False, True)
+                                    CoreCreditsInvoiceID = OnsiteFund.Invoice(GlobalSettings.Database, String.Empty, IsCredit, DateTime.Now, DateTime.Now, OnsiteTestReference & "C", True, False, Fund.EntityID, True, _PostingRestriction, Restriction, 0, BankAcct.BankAccountID, False, True, PostingID, False, True)
                                     OrdersProcessed = True
                                     OnsiteOrderPresent = True
                                 End If
@@ -611,7 +615,9 @@ InvoiceHandheldOrders(Database, IsOnsite, "", "", BankAccount, CustomerSiteID)
 
         End Try
 
-        GlobalSettings.UserOptions.PostingRestrictionID = 0
+        Finally
+            GlobalSettings.UserOptions.PostingRestrictionID = 0
+        End Try
 
     End Function
 
