@@ -464,12 +464,7 @@ Public Class clHw200Coin
                     ' The WriteFile failed, so close the handles
                     ' and set MyDeviceDetected to False so the next
                     ' attempt will find the device if it's still attached.
-                    FileIOApiDeclarations.CloseHandle(WriteHandle)
-                    FileIOApiDeclarations.CloseHandle(ReadHandle)
-                    FileIOApiDeclarations.CloseHandle(HIDHandle)
-                    _HandleSet += 1
-
-                    MyDeviceDetected = False
+                    CloseDeviceHandles()
                     Exit Sub
 
                 End If
@@ -600,12 +595,7 @@ Public Class clHw200Coin
                 Try
                     ' Handles opened or closed since this read started are left alone.
                     If CInt(state(1)) = _HandleSet Then
-                        FileIOApiDeclarations.CloseHandle(WriteHandle)
-                        FileIOApiDeclarations.CloseHandle(ReadHandle)
-                        FileIOApiDeclarations.CloseHandle(HIDHandle)
-                        _HandleSet += 1
-
-                        MyDeviceDetected = False
+                        CloseDeviceHandles()
                     End If
                 Finally
                     _lock.ReleaseMutex()
@@ -625,6 +615,19 @@ Public Class clHw200Coin
 
     Private Delegate Sub MarshalToForm(ByVal action As String, ByVal textToAdd As String)
     Private Delegate Sub ReadInputReportDelegate(ByVal readHandle As Int32, ByVal hidHandle As Int32, ByVal writeHandle As Int32, ByRef myDeviceDetected As Boolean, ByRef readBuffer() As Byte, ByRef success As Boolean)
+
+    ''' <summary>
+    ''' Closes the device handles after a failed send or read, counts the change in _HandleSet and
+    ''' sets MyDeviceDetected to False, so the next attempt finds the device if it's still attached.
+    ''' Called with _lock held.
+    ''' </summary>
+    Private Sub CloseDeviceHandles()
+        FileIOApiDeclarations.CloseHandle(WriteHandle)
+        FileIOApiDeclarations.CloseHandle(ReadHandle)
+        FileIOApiDeclarations.CloseHandle(HIDHandle)
+        _HandleSet += 1
+        MyDeviceDetected = False
+    End Sub
 
     ''' <summary>
     ''' Runs 100 ms after close. It stops polling, then sends 21 disable exchanges back to back
