@@ -448,10 +448,11 @@ Partial Public Class FinancialEntity
 
                     SalesInvoice.OnsiteExport = OnsiteExport
 
+                    Dim SitePosted As Boolean
                     If IsCredit Then
-                        FoundOnse = SalesInvoice.PostCredits(Trans, Finalize, BankAccount)
+                        SitePosted = SalesInvoice.PostCredits(Trans, Finalize, BankAccount)
                     Else
-                        FoundOnse = SalesInvoice.PostOrders(Trans, Finalize, "", CustomerSite, SaleEntities, BankAccount, PostItemsRestriction, PostImmediately, Nothing, IndigentEntities)
+                        SitePosted = SalesInvoice.PostOrders(Trans, Finalize, "", CustomerSite, SaleEntities, BankAccount, PostItemsRestriction, PostImmediately, Nothing, IndigentEntities)
                     End If
 
                     RemoveHandler SalesInvoice.MaximumChanged, AddressOf MaximumChangedHandler
@@ -460,18 +461,18 @@ Partial Public Class FinancialEntity
 
                     ' PostCredits and PostOrders return False when nothing was posted for this
                     ' site.
-                    If Not FoundOnse Then
-                        Throw New EmptyOrderPostingException
+                    If Not SitePosted Then
+                        Checked = True
                     End If
 
                     Database.CommitTransaction()
 
-                    TransactionID = Trans.TransactionID
+                    If SitePosted Then TransactionID = Trans.TransactionID
 
                 Catch ex As Exception
-                    ' An empty posting still commits whatever was written before it, such as the
-                    ' posting row and the open invoice; every other failure rolls back. Either way
-                    ' the exception is rethrown.
+                    ' An EmptyOrderPostingException still commits whatever was written before it,
+                    ' such as the posting row and the open invoice; every other failure rolls back.
+                    ' Either way the exception is rethrown.
                     If ex.GetType = GetType(EmptyOrderPostingException) Then
                         Database.CommitTransaction()
                     Else
@@ -484,8 +485,8 @@ Partial Public Class FinancialEntity
                 End Try
             End If
 
-            ' Checked is False only when this site went through posting. Reaching here means it
-            ' posted something, because an empty result throws above. Checked is then reset so the
+            ' Checked is False only when this site went through posting and posted something,
+            ' because an empty result marks the site as skipped above. Checked is then reset so the
             ' next site starts unskipped.
             If Checked = False Then FoundOnse = True
             Checked = False
@@ -647,7 +648,7 @@ StopHere:
 
 
         ' Trans comes from the factory and is handed back with TransactionFactoryDiscard on the
-        ' duplicate-number, NSF, commit and rollback paths.
+        ' closed-resident, duplicate-number, NSF, commit and rollback paths.
         Trans = GlobalSettings.TransactionFactory.NewTransaction()
 
         If ReissueNumber > 0 Then
@@ -661,6 +662,7 @@ StopHere:
                 If IsActive = False Then
                     ' A closed resident can still be paid while a release is in progress.
                     If Transaction._ReleaseInProgress = False Then
+                        GlobalSettings.TransactionFactoryDiscard(Trans)
                         Throw New Exception("The resident " & DisplayName & " is closed.  You must reopen their account to disburse this check.")
                     End If
                 End If
@@ -754,7 +756,7 @@ StopHere:
 
             ' Only a resident reissue can reach here short of funds, and the shortfall is covered
             ' by a loan of AmountShort.
-            If Not IgnoreNSF And Not FundsAvailible And EntityGroup = EntityGroupEnum.Resident And ReissueNumber > 0 Then
+            If Not IgnoreNSF And Not IgnoreNSFCheckDisburse And Not FundsAvailible And EntityGroup = EntityGroupEnum.Resident And ReissueNumber > 0 Then
                 InsufficentFundLoan(Database, Trans, Trans.BankAccountID, AmountShort, Comment, DateWritten, DatePosted, "", ReissueNumber)
             End If
 
