@@ -38,6 +38,7 @@ Partial Public Class FinancialEntity
         Dim oAutoTransList As AutoTransactionList
 
         Dim iBalance As Integer
+        Dim iMergeTransferAmount As Integer = 0
 
         Dim bErrorFound As Boolean = False
         Dim bAllowErrorLogging As Boolean = False
@@ -100,8 +101,6 @@ Partial Public Class FinancialEntity
                         Errors &= "There are bonds on this account (" & Me.ResidentIDString & ") which must be paid or cancelled before release."
                         bErrorFound = True
                     End If
-                    ' This runs before the collected errors are acted on at 145.
-                    CloseActiveBondsIfCloseBondsOnRelease(CInt(EntityID))
                     Dim lCollectionList As New TransactionList
                     lCollectionList.DBFind(True, TransactionList.DBFindEnum.BondsByEntityID, EntityID)
                     If lCollectionList.Count > 0 Then
@@ -198,6 +197,9 @@ Partial Public Class FinancialEntity
                         ' payments, the write-offs, the disbursements and the account deactivation
                         ' together.
                         moDatabase.JoinTransaction()
+
+                        ' Runs inside the release transaction so it rolls back with the release.
+                        CloseActiveBondsIfCloseBondsOnRelease(CInt(EntityID))
 
                         If PerDiemCustomerID <> 0 Then
                             PerDiemCustomerID = 0
@@ -395,6 +397,9 @@ Partial Public Class FinancialEntity
                                     Select Case Type
                                         Case ResidentReleaseType.CashDisburse, ResidentReleaseType.MergeAccount
                                             CashDisbursement(moDatabase, oRelTrans, iBalance, Comment, bPaysMainDebt, DateWritten, DatePosted, CashDisburseGUID, 0, 0, False)
+                                            If Type = ResidentReleaseType.MergeAccount Then
+                                                iMergeTransferAmount += iBalance
+                                            End If
                                         Case ResidentReleaseType.CheckDisburse
                                             lCheckTransID = CheckDisbursement(moDatabase, oRelTrans, PayTo, lCurrentCheckNumber, iBalance, Comment, PrintCheck, bPaysMainDebt, DateWritten, DatePosted, CheckDisburseGUID, 0, 0, oDrawer.BankAccountID, False, CreateTransactionDetail, Address, City, State, ZipCode, VendorID, SocialSecurityNumber, StateID, InstitutionName, False)
                                         ' For group releases the balance is moved to
@@ -549,8 +554,8 @@ Partial Public Class FinancialEntity
 
                             If Me.EntityGroup = EntityGroupEnum.Resident And oDefEntity.EntityGroup = EntityGroupEnum.Resident Then
 
-                                If iBalance > 0 Then
-                                    oDefEntity.CashReceipt(moDatabase, oRelTrans, iBalance, "BALANCE TRANSFER FROM " & Me.DisplayName, Transaction.AddTypeEnum.Cash, DateNow, DateNow, "", 0, 0, False, Nothing, "", 0, Nothing, "", False, 0)
+                                If iMergeTransferAmount > 0 Then
+                                    oDefEntity.CashReceipt(moDatabase, oRelTrans, iMergeTransferAmount, "BALANCE TRANSFER FROM " & Me.DisplayName, Transaction.AddTypeEnum.Cash, DateNow, DateNow, "", 0, 0, False, Nothing, "", 0, Nothing, "", False, 0)
                                 End If
 
                                 Dim oMergeTransList As New TransactionList
@@ -699,6 +704,7 @@ Partial Public Class FinancialEntity
 
                                     If Not UnitTestTrans Then
                                         sVirtualCardID = LoadVirtualDebitCardless(DebitLibrary.SecureDebit, GlobalSettings.UserOptions.CreditCardSiteCode, GUIDRef.ToString, CStr(GetPrimaryAccountBalance(GlobalSettings.CashDrawer.BankAccountID)), CardStatus.PreLoad, GlobalSettings.UserOptions.TransysaVirtualANI, GlobalSettings.UserOptions.TransysaVirtualAgentNumber, GlobalSettings.UserOptions.TransysaClientID, GlobalSettings.UserOptions.DebitCode, WSTokenManager.GetServiceAnswerComponents(Of SecureDebitCards.AccessTokenAnswerComponents)(GetCreds))
+                                        bVirtualCardValidated = True
                                     End If
 
                                     If Not bVirtualCardValidated OrElse (bVirtualCardValidated And sVirtualCardID <> "") Then
@@ -803,6 +809,8 @@ Partial Public Class FinancialEntity
                 Catch ex As Exception
                     EndRelease(True, ex.ToString)
                     Throw
+                Finally
+                    Transaction._ReleaseInProgress = False
                 End Try
             Else
                 Throw New System.Exception("This resident is being released by another process")
@@ -811,7 +819,7 @@ Partial Public Class FinancialEntity
             ' Validation failures, including the early returns taken when the caller supplied
             ' Errors, mark the release as errored. A failure to update the status is ignored so it
             ' cannot hide the original exception.
-            If Errors.Length > 0 AndAlso bErrorFound Then
+            If Errors IsNot Nothing AndAlso Errors.Length > 0 AndAlso bErrorFound Then
                 Try
                     UpdateReleaseStatus(ReleaseSteps.ErrorReleasing)
                 Catch ex As System.Exception

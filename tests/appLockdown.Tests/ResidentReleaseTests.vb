@@ -43,4 +43,15 @@ Public Class ResidentReleaseTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub AReleaseRefusedForACheckNumberAlreadyWrittenLeavesNoReleaseRunning()
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("RLF" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 1200)
+        Resident.CheckDisbursement(Globals.GlobalSettings.Database, Nothing, "JOHN SMITH", 8801, 200, "", False, True, Now, Now, "", 0, 0, OpenSite.Bank.BankAccountID, False)
+
+        Dim Refused As Exception = Assert.ThrowsAny(Of Exception)(Function() Resident.ReleaseResidentOrig(FinancialEntity.ResidentReleaseType.CheckDisburse, "JOHN SMITH", "", 8801, 0, False, 0, 0, False, Now, Now, "", 0, 0, Nothing, 0, 0, Nothing, 0, 0, "", "", False, "", "", "", "", "", "", "", "", "", "", "", False, False, True))
+        Assert.Contains("already been written", Refused.Message)
+        ' Transactions on closed residents are refused again once the failed release is over.
+        Assert.False(Transaction._ReleaseInProgress)
+    End Sub
+
 End Class
