@@ -773,7 +773,7 @@ Partial Public Class FinancialEntity
 
                     sb.Append("FundName:")
                     sb.Append("""")
-                    sb.Append(siteFund.Name.Replace(vbNewLine, "\n").Replace("\", "\\").Replace(vbTab, "\t").Replace("""", "\""").Replace("/", "\/"))
+                    sb.Append(siteFund.Name.Replace("\", "\\").Replace(vbNewLine, "\n").Replace(vbTab, "\t").Replace("""", "\""").Replace("/", "\/"))
                     sb.Append("""")
                     sb.Append(",")
 
