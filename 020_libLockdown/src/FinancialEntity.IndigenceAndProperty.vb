@@ -252,7 +252,7 @@ Partial Public Class FinancialEntity
 
                         If objAutoMagInListChecks.Count > 0 Then
                             For Each objCheck In objAutoMagInListChecks
-                                If objChecks.Contains(objCheck) Then
+                                If objChecks.Find(objCheck.TransactionID) IsNot Nothing Then
                                 Else
                                     objChecks.Add(objCheck)
                                 End If
@@ -272,10 +272,8 @@ Partial Public Class FinancialEntity
                     Dim dteCalendarStartDate As Date
                     Dim dteCalendarMaxEndDate As Date
 
-                    ' The first of the month is built from an "M/1/yyyy" string converted
-                    ' implicitly under Option Strict Off, so this depends on a culture that reads
-                    ' the month first.
-                    dteCalendarStartDate = CheckDate.Month & "/1/" & CheckDate.Year
+                    ' The first of the month is built from CheckDate's year and month.
+                    dteCalendarStartDate = New Date(CheckDate.Year, CheckDate.Month, 1)
                     ' Moves to IndigentNMCalendarEndDay of CheckDate's month. If that runs past
                     ' the month, it steps back to the month's last day. With end day 31 in a
                     ' 30-day month, the first plus 30 days is the first of the next month, and
@@ -333,7 +331,10 @@ Partial Public Class FinancialEntity
                         objAutoMagInListChecks = TransactionList.GetHoldReleasesForMoneyReceipts(objAutoMagInList, dteCalendarEndDate, dteCalendarStartDate)
                         If objAutoMagInListChecks.Count > 0 Then
                             For Each objCheck In objAutoMagInListChecks
-                                objChecks.Add(objCheck)
+                                If objChecks.Find(objCheck.TransactionID) IsNot Nothing Then
+                                Else
+                                    objChecks.Add(objCheck)
+                                End If
                             Next
                         End If
                     End If
@@ -545,7 +546,7 @@ NextCheck:
 
                     ' This lookup searches the caller's ResidentPropertyList, not the list just
                     ' loaded from the database.
-                    If ResidentPropertyList.Find(ItemNumber).IsActive = False Then
+                    If ResidentPropertyList.Find(ItemNumber) IsNot Nothing AndAlso ResidentPropertyList.Find(ItemNumber).IsActive = False Then
                         oResidentProperty = ResidentPropertyList.Find(ItemNumber)
                         If oResidentProperty Is Nothing Then
                         Else
@@ -621,7 +622,7 @@ NextCheck:
 
                 ' Only active items of this resident with the same group and item number count as
                 ' duplicates here.
-                oResidentPropertyList.ActivateFilter("PropertyGroupID = " & oPropertyGroup.PropertyGroupID & " AND ItemNumber = '" & oResidentProperty.ItemNumber & "' AND IsActive = 1")
+                oResidentPropertyList.ActivateFilter("PropertyGroupID = " & oPropertyGroup.PropertyGroupID & " AND ItemNumber = '" & Replace(oResidentProperty.ItemNumber, "'", "''") & "' AND IsActive = 1")
 
                 If oPropertyGroup.AllowDuplicates OrElse (Not oPropertyGroup.AllowDuplicates AndAlso Not oResidentPropertyList.Count >= 1) OrElse oResidentProperty.ItemNumber.Trim = "" Then
                     oPropertyNew = New ResidentProperty
@@ -674,6 +675,8 @@ NextCheck:
             Throw e
         End Try
 
+        Return True
+
     End Function
 
     Public Function CreatePropertyFromKit(ByVal Kit As PropertyKit, ByVal DateReceived As Date, ByVal Comment As String, ByVal Location1 As String, ByVal Location2 As String, ByVal Location3 As String, ByRef ResidentPropertyList As ResidentPropertyList, ByVal BatchNo As String, ByVal isImport As Boolean, GUIDReceiveBatch As Guid, GUIDFacilityReceiveBatch As Guid) As Boolean
@@ -723,6 +726,8 @@ NextCheck:
             Globals.GlobalSettings.Database.RollbackTransaction()
             Throw e
         End Try
+
+        Return True
 
 
 
