@@ -196,7 +196,7 @@ Partial Public Class FinancialEntity
         End If
 
         If GlobalSettings.UserOptions.CalbemexDebitInterfaceEnabled AndAlso _
-            (Not (Me.IsActive = False AndAlso Me.IsActive) OrElse _Reopened) Then
+            (Not (Me.IsNew = False AndAlso Me.IsActive) OrElse _Reopened) Then
             _Reopened = False
             CalbemexDebitExport()
         End If
@@ -607,7 +607,7 @@ Partial Public Class FinancialEntity
             End If
 
         Catch ex As Exception
-
+            modMisc.EventLogEntry(Me.GetType, ex.ToString, EventLogType.Error)
         End Try
 
     End Sub
