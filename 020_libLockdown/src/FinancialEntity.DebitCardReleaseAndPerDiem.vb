@@ -279,11 +279,16 @@ Partial Public Class FinancialEntity
                                ByVal ReleaseAmount As Integer, ByRef TransactionID As Long) As Boolean
 
         ' The load amount is the transaction's WriteAmount. In demo mode no provider call is made.
+        TransactionID = ReleaseTransaction.TransactionID
         If Not GlobalSettings.UserOptions.DebitDemoMode Then
             Dim LoadError As String = ""
             DebitCardsTokenized.ActivateAndLoadCard(ReleaseTransaction.TransactionID, CardProxy,
                                  Me, ReleaseToContact, ReleaseTransaction.WriteAmount, LoadError)
+            If LoadError.Length > 0 Then
+                Return False
+            End If
         End If
+        Return True
 
 
     End Function
