@@ -135,7 +135,7 @@ Partial Public Class FinancialEntity
             Globals.GlobalSettings.Database.RollbackTransaction()
             ' Other failures are rethrown as a plain Exception with the tag name and the original
             ' message attached.
-            Throw New Exception("The disbursement failed for " & thetag.Name & ". Try again after the sweep is complete." & Environment.NewLine & ex.Message)
+            Throw New Exception("The disbursement failed for " & If(thetag IsNot Nothing, thetag.Name, "the remittance") & ". Try again after the sweep is complete." & Environment.NewLine & ex.Message)
         End Try
 
         Return CheckNumber
@@ -421,6 +421,7 @@ Partial Public Class FinancialEntity
                         Dim theResticionList As New RestrictionList
 
                         If at.RestrictionID > 0 Then
+                            PrivilegeMatched = False
                             theResticionList.dbfind(RestrictionList.DBFindEnum.ByID, at.RestrictionID)
                             Dim theRestriction As Restriction
 
