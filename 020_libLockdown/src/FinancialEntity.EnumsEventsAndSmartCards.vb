@@ -386,7 +386,11 @@ Partial Public Class FinancialEntity
         If sclist.Count > 0 AndAlso sclist.Item(0).EntityID <> 0 Then
             '   Already assigned, so won't recover card
             Dim previous As FinancialEntity = modSmartCards.GetPreviousSmartCardAssignee(SmartCard)
-            Errors = "This card has not been reported lost/damaged.  This card is currently assigned to " & previous.DisplayNameID & "."
+            If Not previous Is Nothing Then
+                Errors = "This card has not been reported lost/damaged.  This card is currently assigned to " & previous.DisplayNameID & "."
+            Else
+                Errors = "This card has not been reported lost/damaged.  This card is currently assigned to an unknown resident."
+            End If
             Return False
         End If
 
@@ -397,6 +401,7 @@ Partial Public Class FinancialEntity
             Dim fn As FinancialEntity = Globals.GlobalSettings.SiteFunds.Find(Globals.GlobalSettings.UserOptions.SmartCardFundID)
             If fn Is Nothing Then
                 Errors = "Cannot find smart card fund"
+                Globals.GlobalSettings.Database.RollbackTransaction()
                 Return False
             End If
 
@@ -451,6 +456,7 @@ Partial Public Class FinancialEntity
             If sc Is Nothing Then
                 ReturnValue = False
                 Errors = "The resident currently does not have a Smart Card issued to their account."
+                Globals.GlobalSettings.Database.RollbackTransaction()
                 Return ReturnValue
             End If
 
