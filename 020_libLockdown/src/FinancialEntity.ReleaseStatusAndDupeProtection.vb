@@ -34,17 +34,17 @@ Partial Public Class FinancialEntity
 				If _row.Birthday.Month = 2 And _row.Birthday.Day = 29 Then
 					'It's a leap year
 					If Date.IsLeapYear(DateToday().Year) Then
-						tmpDate = _row.Birthday.Month & "/" & _row.Birthday.Day & "/" & DateToday().Year
+						tmpDate = New Date(DateToday().Year, _row.Birthday.Month, _row.Birthday.Day)
 					Else
-						tmpDate = "3/1/" & DateToday().Year
+						tmpDate = New Date(DateToday().Year, 3, 1)
 					End If
 				Else
-					tmpDate = _row.Birthday.Month & "/" & _row.Birthday.Day & "/" & DateToday().Year
+					tmpDate = New Date(DateToday().Year, _row.Birthday.Month, _row.Birthday.Day)
 				End If
 			Catch ex As Exception
 				' If the date cannot be built, 1 January is used. It is never after today, so no
 				' year is subtracted.
-				tmpDate = "1/1/" & DateToday().Year
+				tmpDate = New Date(DateToday().Year, 1, 1)
 			End Try
 			If tmpDate > DateToday() Then
 				B = B - 1
@@ -254,8 +254,22 @@ Partial Public Class FinancialEntity
 		' over.
 		If Status = EntityRelease.ReleaseSteps.ErrorReleasing OrElse
 		  Status = EntityRelease.ReleaseSteps.ReleaseFinished Then
-			Globals.GlobalSettings.EntityReleasesBeingReleased.Remove(MyEntityRelease.EntityReleaseID)
+			If MyEntityRelease IsNot Nothing Then
+				Globals.GlobalSettings.EntityReleasesBeingReleased.Remove(MyEntityRelease.EntityReleaseID)
+			Else
+				RemoveReleasingEntity(Globals.GlobalSettings.EntityReleasesBeingReleased, CInt(EntityID))
+			End If
 		End If
+	End Sub
+	' Removes every entry in the releasing dictionary whose value is the given entity ID.
+	Private Shared Sub RemoveReleasingEntity(ByVal Releasing As Hashtable, ByVal EntityID As Integer)
+		Dim Keys As New ArrayList
+		For Each Entry As DictionaryEntry In Releasing
+			If CInt(Entry.Value) = EntityID Then Keys.Add(Entry.Key)
+		Next
+		For Each Key As Object In Keys
+			Releasing.Remove(Key)
+		Next
 	End Sub
 	''' <summary>
 	''' Does nothing for an entity that is not being released. The status is written before any
