@@ -85,7 +85,7 @@ Inherits TableBase
                 ' Non-resident entities and the "NonResident" booking leave BookingID unset.
                 If Resident.EntityGroup = EntityGroupEnum.Resident AndAlso _
                     Resident.BookingID <> "NonResident" Then
-                    If Resident.BookingID <> 0 Then
+                    If IsNumeric(Resident.BookingID) AndAlso Resident.BookingID <> 0 Then
                         oNewDetail.BookingID = Resident.BookingID.Trim
                     Else
                         ' A resident with booking ID 0 aborts the receipt rather than recording a

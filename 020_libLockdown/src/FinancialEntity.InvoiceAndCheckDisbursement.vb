@@ -628,7 +628,7 @@ StopHere:
                 If BookingID <> "NonResident" Then
                     ' When booking IDs are displayed and required, a resident with booking ID 0
                     ' cannot be paid by check.
-                    If BookingID = 0 Then
+                    If Not IsNumeric(BookingID) OrElse BookingID = 0 Then
                         Throw New ZeroBookingIDException(DisplayName)
                     End If
                     CreateTransactionDetail = True

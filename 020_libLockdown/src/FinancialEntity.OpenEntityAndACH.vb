@@ -169,7 +169,9 @@ Partial Public Class FinancialEntity
                 Dim FundKit As FinancialEntity = GlobalSettings.SiteFunds.Find(GlobalSettings.UserOptions.AdmitKitSaleEntityID)
                 ' Taxable kits pass the fund's own tax-in-price flag and tax percent, so the tax
                 ' comes from the fund record.
-                If GlobalSettings.UserOptions.TaxableAdmitKits Then
+                If FundKit Is Nothing Then
+                    ' If the kit fund is not found, the kit is skipped without error.
+                ElseIf GlobalSettings.UserOptions.TaxableAdmitKits Then
                     BillInternal(T, FundKit, 0, GlobalSettings.UserOptions.AdmitKitSalePrice, GlobalSettings.UserOptions.AdmitKitComment,
                              Transaction.BillTypeEnum.SalesFees, 0, 0, DateNow, DateNow, "", 0, 0, 0, True,
                              0, False, False, FundKit.SalesTaxInPrice, FundKit.SalesTaxPercent, 0, False, False, Nothing, 0, 0)
@@ -283,6 +285,7 @@ Partial Public Class FinancialEntity
             Database.RollbackTransaction()
             Throw
         End Try
+        Return CInt(T.TransactionID)
 
     End Function
 
@@ -325,6 +328,7 @@ Partial Public Class FinancialEntity
             Database.RollbackTransaction()
             Throw
         End Try
+        Return CInt(T.TransactionID)
 
     End Function
 
@@ -435,7 +439,7 @@ Partial Public Class FinancialEntity
                     ' A resident with a zero booking ID throws, which rolls back the debit already
                     ' posted above.
                     If BookingID <> "NonResident" Then
-                        If BookingID > 0 Then
+                        If IsNumeric(BookingID) AndAlso BookingID > 0 Then
                             Dim TD As New TransactionDetail
                             TD.TransactionID = CInt(TransactionID)
                             TD.BookingID = BookingID.Trim
@@ -574,7 +578,7 @@ Partial Public Class FinancialEntity
                         If BookingID <> "NonResident" Then
                             ' A resident with a zero booking ID throws, which rolls back the
                             ' deposit already posted.
-                            If BookingID > 0 Then
+                            If IsNumeric(BookingID) AndAlso BookingID > 0 Then
                                 TDetail.BookingID = BookingID.Trim
                             Else
                                 Throw New ZeroBookingIDException(DisplayName)

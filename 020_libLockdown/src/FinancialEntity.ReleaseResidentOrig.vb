@@ -176,13 +176,13 @@ Partial Public Class FinancialEntity
                     End If
 
                     ' When booking IDs are required, a resident's BookingID must be a number of 1
-                    ' or more unless it is "NonResident". Non-numeric text makes CDbl throw.
+                    ' or more unless it is "NonResident". Empty or non-numeric text is refused too.
                     ' Passing this check forces CreateTransactionDetail on for the check
                     ' disbursement.
                     If GlobalSettings.UserOptions.RequireBookingID AndAlso GlobalSettings.UserOptions.DisplayBookingID Then
                         If Me.EntityGroup = EntityGroupEnum.Resident Then
                             If Me.BookingID <> "NonResident" Then
-                                If Me.BookingID = "" OrElse CDbl(Me.BookingID) < 1 Then
+                                If Not IsNumeric(Me.BookingID) OrElse CDbl(Me.BookingID) < 1 Then
                                     Throw New ZeroBookingIDException(Me.DisplayName)
                                 Else
                                     CreateTransactionDetail = True

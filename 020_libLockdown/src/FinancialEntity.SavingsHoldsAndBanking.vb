@@ -166,7 +166,7 @@ Partial Public Class FinancialEntity
                 If EntityGroup = FinancialEntity.EntityGroupEnum.Resident _
                     AndAlso BookingID <> "NonResident" _
                     Then
-                    If BookingID = 0 Then
+                    If Not IsNumeric(BookingID) OrElse BookingID = 0 Then
                         ' This throw comes after DBNew, so the rollback in the catch undoes the
                         ' new transaction.
                         Throw New ZeroBookingIDException(DisplayName)
@@ -285,7 +285,7 @@ Partial Public Class FinancialEntity
             TransactionID = Trans.TransactionID
             If GlobalSettings.UserOptions.DisplayBookingID("") AndAlso GlobalSettings.UserOptions.RequireBookingID("") Then
                 If EntityGroup = FinancialEntity.EntityGroupEnum.Resident AndAlso BookingID <> "NonResident" Then
-                    If BookingID > 0 Then
+                    If IsNumeric(BookingID) AndAlso BookingID > 0 Then
                         Dim TranDetOut As New TransactionDetail
                         TranDetOut.TransactionID = CInt(TransactionID)
                         TranDetOut.BookingID = BookingID.Trim
@@ -372,7 +372,7 @@ Partial Public Class FinancialEntity
                 If EntityGroup = FinancialEntity.EntityGroupEnum.Resident AndAlso BookingID <> "NonResident" Then
                     ' As with transfers into savings, a missing booking ID rolls back the posted
                     ' release.
-                    If BookingID > 0 Then
+                    If IsNumeric(BookingID) AndAlso BookingID > 0 Then
                         Dim TranDetOut As New TransactionDetail
                         TranDetOut.TransactionID = CInt(TransactionID)
                         TranDetOut.BookingID = BookingID.Trim
@@ -460,7 +460,7 @@ Partial Public Class FinancialEntity
 
                 If GlobalSettings.UserOptions.DisplayBookingID("") AndAlso GlobalSettings.UserOptions.RequireBookingID("") Then
                     If EntityGroup = FinancialEntity.EntityGroupEnum.Resident AndAlso BookingID <> "NonResident" Then
-                        If BookingID > 0 Then
+                        If IsNumeric(BookingID) AndAlso BookingID > 0 Then
                             Dim TranDetOut As New TransactionDetail
                             TranDetOut.TransactionID = CInt(TransactionID)
                             TranDetOut.BookingID = BookingID.Trim
@@ -540,7 +540,7 @@ Partial Public Class FinancialEntity
 
                 If GlobalSettings.UserOptions.DisplayBookingID("") AndAlso GlobalSettings.UserOptions.RequireBookingID("") Then
                     If EntityGroup = FinancialEntity.EntityGroupEnum.Resident AndAlso BookingID <> "NonResident" Then
-                        If BookingID > 0 Then
+                        If IsNumeric(BookingID) AndAlso BookingID > 0 Then
                             Dim TranDetOut As New TransactionDetail
                             TranDetOut.TransactionID = CInt(TransactionID)
                             TranDetOut.BookingID = BookingID.Trim
