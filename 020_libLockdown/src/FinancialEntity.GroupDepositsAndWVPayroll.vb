@@ -749,7 +749,7 @@ Inherits TableBase
                     If SavingsEnabled Then
                         SavingsAmount = SavingsTransferAmount(Amount)
                         If SavingsAmount > 0 Then
-                            TransferToSavings(Database, oTransaction, SavingsAmount, "Transfer to Savings", True, oTransaction.DateWritten, oTransaction.DatePosted, "", 0, 0, oTransaction.BankAccountID, False)
+                            TransferToSavings(Database, oTransaction, SavingsAmount, "Transfer to Savings", True, If(oTransaction Is Nothing, DateWritten, oTransaction.DateWritten), If(oTransaction Is Nothing, DatePosted, oTransaction.DatePosted), "", 0, 0, If(oTransaction Is Nothing, GlobalSettings.CashDrawer.BankAccountID, oTransaction.BankAccountID), False)
                         ElseIf SavingsAmount < 0 Then
                             ' A negative transfer amount is clamped to 0 so the later subtractions
                             ' never add money back.
@@ -771,7 +771,7 @@ Inherits TableBase
                     If SavingsEnabled Then
                         MedicalSavingsAmount = MedicalSavingsTransferAmount(Amount)
                         If MedicalSavingsAmount > 0 Then
-                            TransferToSavings(Database, oTransaction, MedicalSavingsAmount, "Transfer to Medical Savings", True, oTransaction.DateWritten, oTransaction.DatePosted, "", 0, 0, oTransaction.BankAccountID, False, ResidentBalanceType.ResidentBalanceTypeEnum.SavingsMedical)
+                            TransferToSavings(Database, oTransaction, MedicalSavingsAmount, "Transfer to Medical Savings", True, If(oTransaction Is Nothing, DateWritten, oTransaction.DateWritten), If(oTransaction Is Nothing, DatePosted, oTransaction.DatePosted), "", 0, 0, If(oTransaction Is Nothing, GlobalSettings.CashDrawer.BankAccountID, oTransaction.BankAccountID), False, ResidentBalanceType.ResidentBalanceTypeEnum.SavingsMedical)
                         ElseIf MedicalSavingsAmount < 0 Then
                             MedicalSavingsAmount = 0
                         End If
