@@ -29,6 +29,9 @@ Partial Public Class FinancialEntity
             ' already saved and 3000 computed, 2000 is returned.
             If CurrentMoneyInSavings + LocalAmount > GlobalSettings.UserOptions.SavingsAmount("") Then
                 LocalAmount = GlobalSettings.UserOptions.SavingsAmount("") - CurrentMoneyInSavings
+                If LocalAmount < 0 Then
+                    LocalAmount = 0
+                End If
             End If
         End If
         Return LocalAmount
@@ -58,6 +61,9 @@ Partial Public Class FinancialEntity
             ' Capped at the medical goal in the same way as the regular savings goal.
             If CurrentMoneyInSavings + LocalAmount > GlobalSettings.UserOptions.MedicalSavingsAmount("") Then
                 LocalAmount = GlobalSettings.UserOptions.MedicalSavingsAmount("") - CurrentMoneyInSavings
+                If LocalAmount < 0 Then
+                    LocalAmount = 0
+                End If
             End If
         End If
         Return LocalAmount
@@ -590,6 +596,7 @@ Partial Public Class FinancialEntity
 
         Trans.Post(True)
 
+        Return Trans.TransactionID
 
     End Function
 
