@@ -116,10 +116,11 @@ Partial Public Class FinancialEntityList
         For Each row In _table.Rows()
             If row.EntityID = value.EntityID Then
                 _table.Rows.Remove(row)
-                Exit For
+                Return True
             End If
         Next
 
+        Return False
     End Function
 
     Public Overrides Function GetEnumerator() As System.Collections.Generic.IEnumerator(Of FinancialEntity)
@@ -180,22 +181,22 @@ Partial Public Class FinancialEntityList
                 rows = CType(_table.Select("EntityID = " & Value.ToString), dsEntities.EntitiesRow())
 
             Case FindEnum.ByBookingNumber
-                rows = CType(_table.Select("BookingID = '" & Value.ToString & "'"), dsEntities.EntitiesRow())
+                rows = CType(_table.Select("BookingID = '" & Value.ToString.Replace("'", "''") & "'"), dsEntities.EntitiesRow())
 
             Case FindEnum.ByResidentIDString
-                rows = CType(_table.Select("SSNString = '" & Value.ToString & "'"), dsEntities.EntitiesRow())
+                rows = CType(_table.Select("SSNString = '" & Value.ToString.Replace("'", "''") & "'"), dsEntities.EntitiesRow())
 
             Case FindEnum.ByName
-                rows = CType(_table.Select("Name = '" & Value.ToString & "'"), dsEntities.EntitiesRow())
+                rows = CType(_table.Select("Name = '" & Value.ToString.Replace("'", "''") & "'"), dsEntities.EntitiesRow())
 
             Case FindEnum.ByLedgerReference
                 rows = CType(_table.Select("LedgerReference = " & Value.ToString), dsEntities.EntitiesRow())
 
             Case FindEnum.ByPhoneOrderID
-                rows = CType(_table.Select("PhoneOrderID = '" & Value.ToString & "'"), dsEntities.EntitiesRow())
+                rows = CType(_table.Select("PhoneOrderID = '" & Value.ToString.Replace("'", "''") & "'"), dsEntities.EntitiesRow())
 
             Case FindEnum.ByGUID
-                rows = CType(_table.Select("GUIDRef = '" & Value.ToString & "'"), dsEntities.EntitiesRow())
+                rows = CType(_table.Select("GUIDRef = '" & Value.ToString.Replace("'", "''") & "'"), dsEntities.EntitiesRow())
 
             Case FindEnum.ByPhoneInterfaceResidentID
                 ' The user option decides which identifier column the phone interface value is
@@ -215,7 +216,7 @@ Partial Public Class FinancialEntityList
                         s = "SSN"
                 End Select
 
-                rows = CType(_table.Select(s & " = '" & Value.ToString & "'"), dsEntities.EntitiesRow())
+                rows = CType(_table.Select(s & " = '" & Value.ToString.Replace("'", "''") & "'"), dsEntities.EntitiesRow())
 
             Case FindEnum.ByResidentWristbandID
                 ' The wristband value is matched against a column chosen by its own user option,
@@ -235,10 +236,10 @@ Partial Public Class FinancialEntityList
                         s = "SSN"
                 End Select
 
-                rows = CType(_table.Select(s & " = '" & Value.ToString & "'"), dsEntities.EntitiesRow())
+                rows = CType(_table.Select(s & " = '" & Value.ToString.Replace("'", "''") & "'"), dsEntities.EntitiesRow())
 
             Case FindEnum.ByPhotoFile
-                rows = CType(_table.Select("PhotoFile = '" & Value.ToString & "'"), dsEntities.EntitiesRow())
+                rows = CType(_table.Select("PhotoFile = '" & Value.ToString.Replace("'", "''") & "'"), dsEntities.EntitiesRow())
         End Select
 
         ' Same result rule as the ID overload: no match gives Nothing and more than one match

@@ -43,4 +43,11 @@ Public Class EntityTests
         Assert.DoesNotContain(Tags.Cast(Of Tag), Function(t) t.CheckMemo = "Quarterly")
     End Sub
 
+    <Fact>
+    Public Sub AFundWhoseNameHasAnApostropheIsFoundByName()
+        Dim Funds As New FinancialEntityList
+        Funds.NewEntity().Name = "SHERIFF'S FUND"
+        Assert.Equal("SHERIFF'S FUND", Funds.Find(FinancialEntityList.FindEnum.ByName, "SHERIFF'S FUND").Name)
+    End Sub
+
 End Class
