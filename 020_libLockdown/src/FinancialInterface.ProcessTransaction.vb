@@ -168,9 +168,9 @@ Partial Public Class FinancialInterface
                                 xmlSb.Append("    <numorder>" & itemCount & "</numorder>" & vbNewLine)
                                 xmlSb.Append("</transaction>" & vbNewLine)
 
-                                Dim xmlData As Byte() = New Byte(xmlSb.Length) {}
                                 Dim encoder As New System.Text.UTF8Encoding()
-                                System.Buffer.BlockCopy(encoder.GetBytes(xmlSb.ToString()), 0, xmlData, 0, xmlSb.Length)
+                                Dim xmlData As Byte() = New Byte(encoder.GetByteCount(xmlSb.ToString()) - 1) {}
+                                System.Buffer.BlockCopy(encoder.GetBytes(xmlSb.ToString()), 0, xmlData, 0, xmlData.Length)
 
                                 ' WebClient.UploadData sends the bytes with POST and returns
                                 ' the raw reply body, which is decoded as UTF-8 below.
@@ -471,7 +471,7 @@ Partial Public Class FinancialInterface
                                             EventLogEntry(Me.GetType, "There was an error processing a BRISANEX canteen refund: " & res.errordesc & ". Financial Interface ID: " & Me.FinancialInterfacesID & " Transaction ID: " & trans.TransactionID & " Resident ID: " & secEntity.ResidentIDString & vbNewLine & "This has been marked as complete and will not try to resend.", EventLogType.Error)
                                             'Send an email regarding this odd error. 
                                             If Globals.GlobalSettings.UserOptions.BRISANEXCanteenLastRefundErrorEmail < DateNow.AddDays(-1) Then
-                                                EMail.SendMailTF(Globals.GlobalSettings.UserOptions.TFSupportEmail, "BRISANEX Canteen Credit Error", "An inmate potentially did not receive a refund for there order after a credit was posted. A BRISANEX server side error occurred when processing a canteen refund: " & res.errordesc & ". There could potentially be errors for other resident credits similar to this one. Please check event viewer at " & Globals.GlobalSettings.Site.Code & vbNewLine & "Financial Interface ID: " & Me.FinancialInterfacesID & " Transaction ID: " & trans.TransactionID & " Resident ID: " & primaryEntity.ResidentIDString & vbNewLine & "This has been marked as complete and will not try to resend.", False, "")
+                                                EMail.SendMailTF(Globals.GlobalSettings.UserOptions.TFSupportEmail, "BRISANEX Canteen Credit Error", "An inmate potentially did not receive a refund for there order after a credit was posted. A BRISANEX server side error occurred when processing a canteen refund: " & res.errordesc & ". There could potentially be errors for other resident credits similar to this one. Please check event viewer at " & Globals.GlobalSettings.Site.Code & vbNewLine & "Financial Interface ID: " & Me.FinancialInterfacesID & " Transaction ID: " & trans.TransactionID & " Resident ID: " & secEntity.ResidentIDString & vbNewLine & "This has been marked as complete and will not try to resend.", False, "")
 
                                                 Globals.GlobalSettings.UserOptions.BRISANEXCanteenLastRefundErrorEmail = DateNow()
                                             End If
@@ -2490,7 +2490,7 @@ Partial Public Class FinancialInterface
                             Dim fenl As New FinancialEntityList
                             fenl.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Me.EntityID)
 
-                            If Not fenl Is Nothing Then
+                            If fenl.Count > 0 Then
                                 primaryEntity = fenl(0)
 
                                 'Check if the inmate is already exists and call the appropriate service
@@ -2640,7 +2640,7 @@ Partial Public Class FinancialInterface
                             Dim fenl As New FinancialEntityList
                             fenl.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Me.EntityID)
 
-                            If Not fenl Is Nothing Then
+                            If fenl.Count > 0 Then
 
                                 Dim tfEnt As FinancialEntity = fenl(0)
                                 Dim getResult As New GTLVACIPhoneTime.GetInmateInfoResponse
@@ -3045,7 +3045,7 @@ Partial Public Class FinancialInterface
                                     rc = ReturnCases.Error
                                     t.Response = "Received an unknown error while attempting to notify about the batch import. Please contact LanlaLin."
                                 End If
-                            Catch ex As EvaluateException
+                            Catch ex As Exception
                                 rc = ReturnCases.Error
                                 t.Response = "Local Exception: " & ex.ToString
                             End Try
@@ -3872,7 +3872,7 @@ Partial Public Class FinancialInterface
                                     ElseIf response.Response = CSGPhoneInterface.WSCallResponse.Responses.Overage Then
                                         ' Overage is handled like Error when deciding
                                         ' completion. The overage flag also triggers the
-                                        ' transaction void at the end while retries remain.
+                                        ' transaction void at the end once the entry closes.
                                         rc = ReturnCases.Overage
                                         If Not response.Message Is Nothing Then
                                             t.Response = response.Message
@@ -4011,11 +4011,10 @@ Partial Public Class FinancialInterface
                         Me.DBUpdate()
                     End If
 
-                    ' An overage voids the transaction only while the entry is still open,
-                    ' which means retries remain and AllowRetries is True. Because the check
-                    ' runs after the saves, it happens on every attempt that ends in Overage,
-                    ' and not on the attempt that closes the entry.
-                    If overage = True AndAlso Me.IsComplete = False Then
+                    ' An overage voids the transaction only once the entry is closed, which
+                    ' means retries are used up or AllowRetries is False. The check runs
+                    ' after the saves, and only the attempt that closes the entry voids it.
+                    If overage = True AndAlso Me.IsComplete = True Then
                         trans.Void(Nothing, t.Response, False, DateNow(), DateNow(), String.Empty, False, Nothing, True, True)
                     End If
 
