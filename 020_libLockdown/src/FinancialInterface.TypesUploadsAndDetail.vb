@@ -209,11 +209,13 @@ Partial Public Class FinancialInterface
 
         'Look to see if they already uploaded the debit time.
         FinInts.DBFind(True, FinancialInterfaceList.DBFindEnum.ByTransactionID, TransID)
-        ' Only the first record returned is compared. AndAlso means GetUploadType runs only when a
-        ' record exists, so an unmapped Me.Type throws here only in that case.
-        If (FinInts.Count > 0 AndAlso FinInts(0).Type = GetUploadType(Me.Type)) Then
-            ReturnValue = True
-        End If
+        ' Every record returned is compared. GetUploadType runs only when a record exists, so an
+        ' unmapped Me.Type throws here only in that case.
+        For Each FinInt As FinancialInterface In FinInts
+            If FinInt.Type = GetUploadType(Me.Type) Then
+                ReturnValue = True
+            End If
+        Next
 
         ' This runs after the lookup and overrides its result, so zero returns True even when
         ' nothing was found.
