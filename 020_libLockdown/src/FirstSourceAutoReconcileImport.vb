@@ -164,7 +164,7 @@ Public Class FirstSourceAutoReconcileImport
             ParsedLine.DepositCreditAmount = "0"
         Else
             Dim DepositAmount As Double = Double.Parse(Pieces(FirstSourceReconcileFields.DepositCreditAmount).Trim)
-            ParsedLine.DepositCreditAmount = Integer.Parse(DepositAmount * 100).ToString
+            ParsedLine.DepositCreditAmount = CInt(Math.Round(DepositAmount * 100)).ToString
 
         End If
 
@@ -173,7 +173,7 @@ Public Class FirstSourceAutoReconcileImport
 
         Else
             Dim WithdrawalAmount As Double = Double.Parse(Pieces(FirstSourceReconcileFields.WithdrawalDebitAmount).Trim)
-            ParsedLine.WithdrawalDebitAmount = Integer.Parse(WithdrawalAmount * 100).ToString
+            ParsedLine.WithdrawalDebitAmount = CInt(Math.Round(WithdrawalAmount * 100)).ToString
 
         End If
         Return ParsedLine
