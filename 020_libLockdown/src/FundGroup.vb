@@ -88,7 +88,7 @@ Public Class FundGroup
     Public Shared Sub CreateNewFundGroup(Name As String, IsActive As Boolean, PreventSweep As Boolean)
         ' A name that is blank or only whitespace throws. A name already in use also throws.
         If Name.Trim.Length = 0 Then Throw New Exception("New fund group must have a name")
-        If GetFundGroupByName(Name) Is Nothing = False Then Throw New Exception(_NameExists)
+        If GetFundGroupByName(Name.Trim) Is Nothing = False Then Throw New Exception(_NameExists)
 
         Dim fg As New FundGroup
         fg.Name = Name.Trim
