@@ -160,7 +160,11 @@ Public Class FundGroupsList
         ' The comparison requires exactly FundGroup. The test instance built here creates its own
         ' dataset and row, which are then discarded.
         If value.GetType Is PassedTypeTest.GetType Then
-            _table.AddFundGroupsRow(CType(value.DataRow, dsFundGroups.FundGroupsRow))
+            If value.DataRow.Table Is _table Then
+                _table.AddFundGroupsRow(CType(value.DataRow, dsFundGroups.FundGroupsRow))
+            Else
+                _table.ImportRow(value.DataRow)
+            End If
         Else
             Throw New Exception("Bad data type")
         End If
@@ -186,9 +190,10 @@ Public Class FundGroupsList
         For Each row In _table.Rows
             If row.FundGroupID = value.FundGroupID Then
                 _table.Rows.Remove(row)
-                Exit For
+                Return True
             End If
         Next
+        Return False
 
     End Function
 
