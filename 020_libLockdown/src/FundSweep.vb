@@ -21,6 +21,7 @@ Public Class FundSweep
     Private _dctInclude As New Hashtable
     Private _dctTransactions As New Hashtable
     Dim _BindInProgress As Boolean = False
+    Private _BindStartDate As Date
 
     Dim _Transactions As New TransactionList
     Dim _Transaction As Transaction
@@ -140,6 +141,7 @@ Public Class FundSweep
                 Else
                     Accounts.ActivateFilter("BankAccountID = 0")
                 End If
+                _BindStartDate = StartDate
                 With StartDate
                     Dim st As New DateTime(.Year, .Month, .Day, 23, 59, 59, 999)
                     Dim fbal As Boolean
@@ -224,7 +226,7 @@ Public Class FundSweep
                             loBal += loTrans.ClrAmount
                         Next
                     Else
-                        _AccountChanges.SinceDate = StartDate
+                        _AccountChanges.SinceDate = _BindStartDate
                         StartDate = EndDate
                         inclEndDate = False
                         _AccountChanges.LoadChangesByAccountID(Globals.GlobalSettings.Database, False, CInt(Account.AccountID), Account.Type)
