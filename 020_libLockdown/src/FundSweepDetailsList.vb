@@ -138,12 +138,13 @@ Public Class FundSweepDetailsList
 
         For Each rowDelete In _table.Rows
             If rowDelete.FundSweepDetailID = value.FundSweepDetailID Then
-                ' Only the first row with a matching ID is removed. Exit For stops the loop
+                ' Only the first row with a matching ID is removed. Returning here stops the loop
                 ' before it would step over the changed collection.
                 _table.Rows.Remove(rowDelete)
-                Exit For
+                Return True
             End If
         Next
+        Return False
     End Function
 
     Public Overrides Function GetEnumerator() As IEnumerator(Of FundSweepDetails)
