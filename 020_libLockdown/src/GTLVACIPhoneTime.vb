@@ -386,7 +386,7 @@ Public Class GTLVACIPhoneTime
             Case FinancialEntity.ResidentIDTypes.ResidentIDString
                 InmateID = Resident.ResidentIDString
             Case FinancialEntity.ResidentIDTypes.SocialSecurityID
-                InmateID = Resident.ResidentIDString
+                InmateID = Resident.SocialSecurityID
         End Select
         ' Padding only lengthens. With a length of 6, "123" becomes "000123", and an ID longer
         ' than 6 is sent unchanged.
