@@ -92,11 +92,12 @@ Public Class GTPdfOrderImport
     Public Sub New()
         ' The file name is fixed here, so a second Import on the same instance overwrites the
         ' first output.
-        _OutputFile = "Order_" & Date.Now.ToString("yyyyMMdd_hhmmss")
+        _OutputFile = "Order_" & Date.Now.ToString("yyyyMMdd_HHmmss")
     End Sub
 
     Public Sub Import()
         infile = New StreamReader(_InputFile)
+        Try
         outfile = New StreamWriter(Path.Combine(Path.Combine(GlobalSettings.UserOptions.CustomerImportPath(), _SiteCode), _OutputFile))
         Dim orderdate As String
         Dim inmateid As String
@@ -235,7 +236,7 @@ Public Class GTPdfOrderImport
 
                 Dim col As New FinancialEntityList
                 Dim t As CustomerDetail
-                Dim success As Boolean = True
+                Dim success As Boolean = False
                 col.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.CustomerSite)
                 For Each e In col
                     t = e.GetCustomerDetail()
@@ -291,8 +292,10 @@ Public Class GTPdfOrderImport
             middlename = ""
             dormCell = ""
         Loop
-        infile.Close()
-        outfile.Close()
+        Finally
+            infile.Close()
+            If outfile IsNot Nothing Then outfile.Close()
+        End Try
     End Sub
 
     ''' <summary>
