@@ -375,13 +375,13 @@ Public Class GardeNixGenericLANDAVEL
 
     Protected Overloads Overrides Function AfterImport() As String
         Dim Result As String
-        ' Errors from CloseInactive are swallowed, so completion is still logged and
+        ' Errors from CloseInactive are logged, and completion is still logged and
         ' ImportComplete still raised.
         Try
             CloseInactive()
 
         Catch ex As Exception
-
+            EventLogEntry(Me.GetType, "GardeNix LANDAVEL close inactive error: " & vbCrLf & ex.Message, EventLogType.Error)
         End Try
         ' StartTime is set when the instance is created, so the reported seconds include any time
         ' before the import began.
@@ -542,7 +542,9 @@ Public Class GardeNixGenericLANDAVEL
                String.Compare(Entity.Location2, LineData.Location2, True) = 0 AndAlso _
                String.Compare(Entity.Location3, LineData.Location3, True) = 0 AndAlso _
                String.Compare(Entity.Location4, LineData.Location4, True) = 0 AndAlso _
+               IsDate(LineData.BookinDate) AndAlso _
                Date.Compare(Entity.BookInDate, CType(LineData.BookinDate, Date)) = 0 AndAlso _
+               IsDate(LineData.DateofBirth) AndAlso _
                Date.Compare(Entity.Birthday, CType(LineData.DateofBirth, Date)) = 0 AndAlso _
                String.Compare(Entity.Gender, LineData.Sex, True) = 0 AndAlso _
                Entity.HeldForAgency = CType(FeeCodeHash.Item(LineData.FeeCode.Trim.ToUpper), String) AndAlso _
