@@ -187,7 +187,7 @@ Public Class GenericBonding1Interface
                         ' The resident can only move when nothing has cleared. The old bond is
                         ' cancelled and a new one with the same ArrestID-ChargeSeq key is created
                         ' for the new resident.
-                        If tmpRow.BondAmt <> 0 AndAlso tmpBond.ClrAmount = 0 AndAlso Not tmpBond.IsVoided AndAlso tmpBondDetail.BondStatus = TransactionDetail.BondStatuses.Unpaid Then
+                        If tmpRow.BondAmt > 0 AndAlso tmpBond.ClrAmount = 0 AndAlso Not tmpBond.IsVoided AndAlso tmpBondDetail.BondStatus = TransactionDetail.BondStatuses.Unpaid Then
                             Transaction.CancelBond(tmpBond, tmpBondDetail, TransactionDetail.BondStatuses.Cancelled, Date.Now, Date.Now)
                             newBondID = FoundRes.CreateBond(Nothing, BondAgency, tmpRow.BondAmt * 100, Transaction.BondTypes.Cash, tmpRow.ChargeDesc, _
                                                             tmpRow.CaseNum, "", "", tmpRow.UniqueBondID)
@@ -245,7 +245,7 @@ Public Class GenericBonding1Interface
             ' Only bonds loaded in BeforeImport are checked, which belong to active residents;
             ' bonds created this run are not in this list.
             For Each tmpBond As Transaction In _Bonds
-                ' An error on a single bond is ignored, and that bond is not counted as cancelled.
+                ' An error on a single bond is logged, and that bond is not counted as cancelled.
                 Try
 
                     ' CHECK IF THEY ARE NOT CLEARED, NOT CANCELES, AND IN THE USER'S DRAWER
@@ -263,7 +263,7 @@ Public Class GenericBonding1Interface
                     End If
 
                 Catch ex As Exception
-
+                    EventLogEntry(Me.GetType, "Generic Bonding 1 Interface: error cancelling bond " & tmpBond.TransactionID.ToString & vbCrLf & ex.ToString, EventLogType.Error)
                 End Try
             Next
 
@@ -294,8 +294,8 @@ Public Class GenericBonding1Interface
         ' method then throws.
         RaiseEvent ImportComplete()
 
-        ' Failed lines also count, so this throws only when no line got past parsing.
-        If NumBondsFound <= 0 Then
+        ' Failed lines are excluded, so this throws when no line succeeded.
+        If NumBondsFound - NumBondsFailed <= 0 Then
             Throw New Exception("No bonds successful. File moved to Failures folder.")
         Else
             CloseBondsWhichAreNotFound()
