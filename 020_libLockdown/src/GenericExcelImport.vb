@@ -131,6 +131,7 @@ Public Class GenericExcelImport
             Catch ex As Exception
                 ' A failure on any row undoes the whole import, including the privilege reset.
                 tmpDatabase.RollbackTransaction()
+                xlconn.Close()
                 Throw ex.GetBaseException
             End Try
 
@@ -190,7 +191,7 @@ Public Class GenericExcelImport
 				.LastName = _LastName.Trim
 				.MiddleName = _MiddleName.Trim
 				.SurName = _Suffix.Trim
-				.Gender = "M"
+				.Gender = IIf(_Sex.Trim.ToUpper.StartsWith("F"), "F", "M")
 				' Must be read before IsActive is set to True below, or the reopen step is
 				' skipped.
 				Dim PreviouslyNonActive As Boolean = False
@@ -201,7 +202,7 @@ Public Class GenericExcelImport
 				.PrivilegeLevel = 5
 				.Location1 = _Location1.Trim
 				.Location2 = _Location2.Trim
-				.ResidentIDString = _ID
+				.ResidentIDString = _ID.Trim
 				If _DOB <> Nothing Then .Birthday = _DOB
 				If IsNumeric(_Balance) Then
 					' Stored as whole cents in an Integer: 25.10 becomes 2510.
@@ -273,7 +274,7 @@ Public Class GenericExcelImport
 
 			' Debts are billed after the balance is opened and on every run, so importing the same
 			' sheet twice bills them twice.
-			If DebtNumber > 0 Then
+			If DebtNumber > 0 AndAlso tmpFund IsNot Nothing AndAlso tmpFund.Name = "Old Commissary Debt" Then
 				tmpEntity.BillInternal(Nothing, tmpFund, DebtNumber, "IMPORTED DEBT", Transaction.BillTypeEnum.SalesFees)
 			End If
 
@@ -284,7 +285,7 @@ Public Class GenericExcelImport
 				End If
 			Next
 
-			If MedicalNumber > 0 Then
+			If MedicalNumber > 0 AndAlso tmpFund IsNot Nothing AndAlso tmpFund.Name = "Old Medical Debt" Then
 				tmpEntity.BillInternal(Nothing, tmpFund, MedicalNumber, "IMPORTED DEBT", Transaction.BillTypeEnum.SalesFees)
 			End If
 
