@@ -55,7 +55,7 @@ Public MustInherit Class Action
                 End If
             Case ActionCondition.ContinuationTypes.Or
                 If ConditionQueue.Count > 0 Then
-                    retval = PreviousValue Or ValidateValues(CurrentCondition.Validate(Data), ConditionQueue, Data, ActionCondition.ContinuationTypes.Or)
+                    retval = PreviousValue Or ValidateValues(CurrentCondition.Validate(Data), ConditionQueue, Data, CurrentCondition.ContinuationType)
                 Else
                     retval = PreviousValue Or CurrentCondition.Validate(Data)
                 End If
