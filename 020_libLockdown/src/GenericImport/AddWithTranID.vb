@@ -42,7 +42,7 @@ Public Class AddWithTranID
 
     Protected Overrides Sub ExecuteData(ByVal Data As Object)
         ' This value is replaced below by AmountField's value.
-        Dim Amount As Decimal = _ImportField.ParsedValue
+        Dim Amount As Decimal = 0
         Dim FinEntity As FinancialEntity
         Dim TransList As New InterfaceTransactionDetailList
         Dim InterfaceTran As InterfaceTransactionDetail
