@@ -63,6 +63,7 @@ Namespace GenericImport
 
                 _CombinedDate = Month & "/" & Day & "/" & Year
             End If
+            Return _CombinedDate
         End Function
 
     End Class
