@@ -128,9 +128,11 @@ Namespace GenericImport
                 Case "TODAY"
                     _BaseDate = DateNow.Date()
                 Case Else
-                    ' Any other text goes through CType, which parses with the current culture and
-                    ' throws InvalidCastException if the text is not a date.
-                    _BaseDate = CType(BaseDate, DateTime)
+                    ' Any other text is parsed in the documented US month/day/year form whatever the
+                    ' current culture, and throws InvalidCastException if the text is not a date.
+                    If Not DateTime.TryParse(BaseDate, System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.AllowWhiteSpaces Or System.Globalization.DateTimeStyles.NoCurrentDateDefault, _BaseDate) Then
+                        Throw New InvalidCastException("BaseDate is not a valid date")
+                    End If
             End Select
 
 
