@@ -289,6 +289,7 @@ Namespace GenericImport.FullRosterClose
 
                                 'Close the resident account
                                 Dim strErrorMessage As String = String.Empty
+                                bNoCloseErrors = True
 
                                 If _CloseOptions.ReleaseProperty = True Then
 
@@ -343,9 +344,8 @@ Namespace GenericImport.FullRosterClose
                                         Throw New Exception(strErrorMessage)
                                     Else
                                         EventLogEntry(Me.GetType(), strErrorMessage, EventLogType.Error)
-                                        ' Once False it stays False for the rest of the loop, so
-                                        ' CloseActions are skipped for this resident and every
-                                        ' later one.
+                                        ' CloseActions are skipped for this resident; the flag is
+                                        ' reset before the next resident is closed.
                                         bNoCloseErrors = False
                                     End If
                                 End If
