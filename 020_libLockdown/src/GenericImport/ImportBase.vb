@@ -151,13 +151,14 @@ Public MustInherit Class ImportBase
         Dim iColumn As Integer = 0
         Dim parseFailure As Boolean = False
         Dim returnString As String
+        Dim subField As DateCombineParser
         While Me._RecordSource.LoadRecords
             Try
                 ' Reset per record set, so one bad record marks only its own set as failed.
                 parseFailure = False
                 Me.BeforeImport()
                 Dim iRecord As Integer = 0
-                ' Unlike ImportWithFailure, DateCombineParser fields are not combined in this
+                ' As in ImportWithFailure, DateCombineParser fields are combined in this
                 ' loop.
                 For Each oRecord As UnparsedRecord In Me._RecordSource.Records
                     Try
@@ -170,6 +171,12 @@ Public MustInherit Class ImportBase
                         Me._IdentityField.SetValue(oRecord.UnparsedValues(Me._IdentityField.Position))
 
                         For Each field As ImportField In _DataFields
+                            For Each parser As FieldParser In field.Parsers
+                                If parser.GetType Is GetType(DateCombineParser) Then
+                                    subField = parser
+                                    subField.Combine(oRecord.UnparsedValues(CInt(subField.Components(0))), oRecord.UnparsedValues(CInt(subField.Components(1))), oRecord.UnparsedValues(CInt(subField.Components(2))))
+                                End If
+                            Next
                             If oRecord.UnparsedValues.Length > field.Position Then
                                 field.Clear()
                                 field.SetValue(oRecord.UnparsedValues(field.Position))
