@@ -29,7 +29,7 @@ Namespace GenericImport
         Public ReadOnly Property MultiValueFieldIndex() As Integer Implements IReleaseActionCondition.MultiValueFieldIndex
             Get
                 Dim rtn As Integer = Nothing
-                rtn = rtn
+                rtn = MultiValueIndex
                 Return rtn
             End Get
         End Property
