@@ -38,7 +38,7 @@ Namespace GenericImport
         Protected Overrides Function LoadRecordsFromSource() As Boolean
             Dim records As New ArrayList
             Dim xmlDoc As New Xml.XmlDocument
-            Dim spillmanService As New SpillmanSOAP.ProcessXMLService
+            Using spillmanService As New SpillmanSOAP.ProcessXMLService
 
             If Not _HasRun Then
                 spillmanService.Url = _Endpoint
@@ -48,14 +48,18 @@ Namespace GenericImport
                 ' Expect100Continue is a process-wide setting, so it is turned off only around the
                 ' call and restored afterwards.
                 System.Net.ServicePointManager.Expect100Continue = False
+                Dim response As String
+                Try
                 ' The query and the response go to both the application log and log4net at debug
                 ' level.
                 GlobalSettings.Log.WriteEntry(_XMLQuery)
                 LogToLog4Net(_XMLQuery, EventLogType.Debug, New LogWrapper(Me.GetType))
-                Dim response As String = spillmanService.processXMLDocument(_XMLQuery)
+                response = spillmanService.processXMLDocument(_XMLQuery)
                 GlobalSettings.Log.WriteEntry(response)
                 LogToLog4Net(response, EventLogType.Debug, New LogWrapper(Me.GetType))
+                Finally
                 System.Net.ServicePointManager.Expect100Continue = Expect100C
+                End Try
 
                 xmlDoc.LoadXml(response)
                 ' GetElementsByTagName matches at any depth, and each element's whole OuterXml
@@ -73,6 +77,7 @@ Namespace GenericImport
             Else
                 Return False
             End If
+            End Using
 
         End Function
 
