@@ -87,6 +87,9 @@ Namespace GenericImport
             If Data.GetType IsNot GetType(String) AndAlso Data.GetType IsNot GetType(String()) Then
                 Throw New Exception("Invalid datatype for StringListMatch Condition")
             End If
+            If Data.GetType Is GetType(String) Then
+                Data = New String() {CType(Data, String)}
+            End If
             For Each s As Object In CType(Data, IEnumerable)
                 ' An array matches when any element equals the match value, and the first match
                 ' ends the loop. The third argument makes the comparison ignore case. An empty
