@@ -193,6 +193,9 @@ Public Class ResidentTemplateImporter
 
                 ' The directory checks compare DirectoryInfo.FullName strings exactly and apply
                 ' only when no WebPath is set.
+                If WebPath = String.Empty AndAlso ImportPath Is Nothing AndAlso (Not ArchivePath Is Nothing OrElse Not FailurePath Is Nothing) Then _
+                    Throw New Exception("Import path must be specified")
+
                 If WebPath = String.Empty AndAlso Not ArchivePath Is Nothing AndAlso ImportPath.FullName = ArchivePath.FullName Then _
                     Throw New Exception("Import path and archive path cannot be the same")
 
@@ -737,9 +740,10 @@ Public Class ResidentTemplateImporter
                 End If
                 AttributeValue = ParserNode.Attributes("UnmappedValue")
                 If AttributeValue IsNot Nothing Then
-                    ' CInt throws on a non-numeric UnmappedValue.
+                    ' CInt throws on a non-numeric UnmappedValue; a fraction, which CInt would
+                    ' round, is refused.
                     UnmappedValue = CInt(AttributeValue.Value)
-                    If Not IsNumeric(UnmappedValue) Then
+                    If CDbl(AttributeValue.Value) <> UnmappedValue Then
                         Throw New Exception("Unmapped value must be an integer")
                     End If
                 End If

@@ -85,10 +85,10 @@ Public MustInherit Class TemplateImporter
                 Dim UnmappedValue As Integer
                 UnmappedOptionNode = ParserNode.Attributes("UnmappedValue")
                 If UnmappedOptionNode IsNot Nothing Then
-                    ' CInt rounds halves to even, so "2.5" gives 2 and "3.5" gives 4. Text that is
-                    ' not numeric throws InvalidCastException.
+                    ' CInt would round a fraction ("2.5" gives 2), so a value that is not whole is
+                    ' refused. Text that is not numeric throws InvalidCastException.
                     UnmappedValue = CInt(UnmappedOptionNode.Value)
-                    If Not IsNumeric(UnmappedValue) Then Throw New Exception("Unmapped value must be an integer")
+                    If CDbl(UnmappedOptionNode.Value) <> UnmappedValue Then Throw New Exception("Unmapped value must be an integer")
                 End If
                 NewParser = New MappingIntParser(Maps, UnmappedOption, UnmappedValue)
             Case "NameStringParser"
@@ -199,6 +199,7 @@ Public MustInherit Class TemplateImporter
                 If RecordSourceNodeAttrib IsNot Nothing Then LineSkips = CInt(RecordSourceNodeAttrib.Value)
 
                 'Validate file paths
+                If WebPath = String.Empty AndAlso Path Is Nothing AndAlso (ArchivePath IsNot Nothing OrElse FailurePath IsNot Nothing) Then Throw New Exception("Import path must be specified")
                 If WebPath = String.Empty AndAlso ArchivePath IsNot Nothing AndAlso Path.FullName = ArchivePath.FullName Then
                     Throw New Exception("Import path and archive path cannot be the same")
                 End If
