@@ -62,8 +62,8 @@ Public Class GenericPositivePay
 
                 ' FileMode.Create overwrites a file of the same name. The name only changes
                 ' between runs when the template sets FileNameDate.
-                Dim fs = New IO.FileStream(FileName, IO.FileMode.Create, IO.FileAccess.Write)
-                Dim sw As New IO.StreamWriter(fs)
+                Using fs = New IO.FileStream(FileName, IO.FileMode.Create, IO.FileAccess.Write)
+                Using sw As New IO.StreamWriter(fs)
 
                 ' The header and footer are built after FillDataLines because their counts and
                 ' totals come from formatting the data lines.
@@ -79,6 +79,8 @@ Public Class GenericPositivePay
                 If Not footerLine.Equals(String.Empty) Then sw.WriteLine(footerLine)
 
                 sw.Close()
+                End Using
+                End Using
                 Globals.GlobalSettings.Database.CommitTransaction()
                 Success = True
             Else
