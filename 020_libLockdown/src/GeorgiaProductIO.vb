@@ -39,6 +39,13 @@ Public Class GeorgiaProductIO
 
         Dim Prod As Product
         Prod = Nothing
+        Dim ep As Product
+        For Each ep In _Products
+            If ep.OrderCode = CInt(p.ScanCode) Then
+                Prod = ep
+                Exit For
+            End If
+        Next
         If Prod Is Nothing Then
             Prod = _Products.NewProduct
         End If
