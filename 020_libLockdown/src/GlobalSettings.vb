@@ -714,7 +714,7 @@ Public Class GlobalSettings
     End Sub
 
     ''' <summary>
-    ''' The first non-voided close seeds the search; later entries replace it when posted later.
+    ''' The first non-voided close seeds the search; later non-voided ones replace it when posted later.
     ''' Example: last close posted 3/15 at 17:30 gives a period start of 3/16 at 00:00. With no
     ''' close, the period starts 1/1/1990.
     ''' </summary>
@@ -726,7 +726,7 @@ Public Class GlobalSettings
             If LastClose Is Nothing Then
                 If Transaction.IsVoided = False Then LastClose = Transaction
             Else
-                If Transaction.DatePosted > LastClose.DatePosted Then LastClose = Transaction
+                If Transaction.IsVoided = False AndAlso Transaction.DatePosted > LastClose.DatePosted Then LastClose = Transaction
             End If
         Next
         Dim ThisDate As Date
@@ -768,6 +768,7 @@ Public Class GlobalSettings
     Public Shared Function GetAccountList() As AccountList
         Dim List As AccountList = Nothing
         Dim PoolListFound As Boolean = False
+        SyncLock AccountListPool
         For Each List In AccountListPool
             If List.PoolLock = False And List.Count = 0 Then
                 PoolListFound = True
@@ -779,6 +780,7 @@ Public Class GlobalSettings
             AccountListPool.Add(List)
         End If
         List.PoolLock = True
+        End SyncLock
         Return List
     End Function
 

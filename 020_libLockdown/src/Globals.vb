@@ -1114,6 +1114,7 @@ Public Class Globals
         Dim Target As AccountList
         Dim SearchStatus As Boolean = False
 
+        SyncLock AccountListPool
         Dim Iter As IEnumerator = AccountListPool.GetEnumerator
         Do While Iter.MoveNext
             Target = CType(Iter.Current, AccountList)
@@ -1129,6 +1130,7 @@ Public Class Globals
         End If
 
         Target.PoolLock = True
+        End SyncLock
         Return Target
     End Function
 
