@@ -1073,7 +1073,7 @@ Public Class Globals
             If LastClosing Is Nothing Then
                 If Not target.IsVoided Then LastClosing = target
             Else
-                If target.DatePosted > LastClosing.DatePosted Then LastClosing = target
+                If Not target.IsVoided AndAlso target.DatePosted > LastClosing.DatePosted Then LastClosing = target
             End If
         Next
 
