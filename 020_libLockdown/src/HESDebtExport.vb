@@ -157,7 +157,6 @@ Public Class HESDebtExport
         Else
             _FileContents.Append(Delimiter)
             _FileContents.Append(Delimiter)
-            _FileContents.Append(Delimiter)
         End If
         _FileContents.Append(CurrentEntity.DateClosed.ToShortDateString()) 'Date resident released
         _FileContents.Append(Delimiter)

@@ -269,4 +269,30 @@ Public Class ImportExportTests
         Assert.Equal(0L, CLng(OldChecks.GetPrimaryAccountBalance))
     End Sub
 
+    <Fact>
+    Public Sub HESDebtExportKeepsTheColumnsOfAResidentWithoutAnAlternateContact()
+        Dim Entities As New FinancialEntityList
+        Dim Fund As FinancialEntity = Entities.NewEntity
+        Fund.EntityGroup = FinancialEntity.EntityGroupEnum.SiteFund
+        Fund.Name = "HES DEBT"
+        Fund.LastName = "HES DEBT"
+        Fund.OpenEntity(Globals.GlobalSettings.Database, 0, Transaction.AddTypeEnum.Cash, "")
+        Dim Resident As FinancialEntity = Entities.NewEntity
+        Resident.EntityGroup = FinancialEntity.EntityGroupEnum.Resident
+        Resident.ResidentIDString = "H100"
+        Resident.LastName = "HALE"
+        Resident.FirstName = "HANK"
+        Resident.OpenEntity(Globals.GlobalSettings.Database, 1000, Transaction.AddTypeEnum.Cash, "")
+        Dim Debts As New TransactionList
+        Debts.DBFind(True, TransactionList.DBFindEnum.TransactionByID, Resident.BillInternal(Nothing, Fund, 700, "Debt"))
+
+        Dim FileName As String = Path.Combine(_Folder, "Collections.csv")
+        Dim Export As New HESDebtExport With {.FileName = FileName}
+        Export.Export(Debts)
+
+        ' The amount stays in the header's 16th column (Amount), after the release date.
+        Dim Fields() As String = File.ReadAllLines(FileName)(1).Split(","c)
+        Assert.Equal("7.00", Fields(15))
+    End Sub
+
 End Class
