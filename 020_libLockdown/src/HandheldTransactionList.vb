@@ -164,11 +164,12 @@ Public Class HandheldTransactionList
                         ' the previous line's, so lines grouped by entity need fewer queries.
                         If fin Is Nothing OrElse fin.EntityID <> hh.EntityID Then
                             allFinancialEntities.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, hh.EntityID)
-                            If allFinancialEntities.Count > 0 Then fin = allFinancialEntities(0)
+                            If allFinancialEntities.Count > 0 Then fin = allFinancialEntities(0) Else fin = Nothing
                         End If
                         If Not fin Is Nothing Then
                             Dim prod As New Product
                             prod = GlobalSettings.AllProducts.Find(ProductList.FindEnum.ByProductID, hh.ProductID)
+                            If prod Is Nothing Then Continue For
 
                             p = allPreorders.NewPreorder
                             p.HandheldLineID = hh.HandheldLineID
