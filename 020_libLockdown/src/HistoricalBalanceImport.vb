@@ -59,7 +59,7 @@ Public Class HistoricalBalanceImport
                 _Resident = _Residents(0)
             End If
 
-            If _Resident.GetPrimaryAccountBalance <> CDbl((_Line.Balance)) * 100 Then
+            If _Resident.GetPrimaryAccountBalance <> CDbl((_Line.Balance)) Then
                 ' Balances do not match.
                 Dim change As Integer = (_Line.Balance) - _Resident.GetPrimaryAccountBalance
 
