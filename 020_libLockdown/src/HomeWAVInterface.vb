@@ -80,7 +80,7 @@ Public Class HomeWAVInterface
             Dim Service As IHomeWAVPhoneService = ServiceWrappers.GetHomeWAVPhoneTimeService()
             SetValues()
             If Entity IsNot Nothing Then Response = Service.UpdateAccount(HomeWAVEndpoint, HomeWAVUser, HomeWAVKey, MakeEntityObject(Entity))
-            If Not Response.Success Then EventLogEntry(Me.GetType, Response.ErrorMessage, EventLogType.Error)
+            If Response IsNot Nothing AndAlso Not Response.Success Then EventLogEntry(Me.GetType, Response.ErrorMessage, EventLogType.Error)
         Catch ex As Exception
             EventLogEntry(Me.GetType, ex.Message, EventLogType.Error)
         End Try
@@ -214,9 +214,9 @@ Public Class HomeWAVInterface
                         HomeWAVResponse.CustomerResponse = HomeWAVResponse.CustomerUpdateResponses.Duplicate
                         HomeWAVResponse.ErrorMessage = Response.ErrorMessage
                     Else
-                        ' A refund amount of zero or less still counts as Success, so the
-                        ' interface can complete without posting a bill.
-                        If CDbl(Response.RefundAmount) <= 0 Then
+                        ' When the service succeeds, a refund amount of zero or less still counts
+                        ' as Success, so the interface can complete without posting a bill.
+                        If Response.Success AndAlso CDbl(Response.RefundAmount) <= 0 Then
                             HomeWAVResponse.CustomerResponse = HomeWAVResponse.CustomerUpdateResponses.Success
                             HomeWAVResponse.ErrorMessage = "Interface completed because refund amount was $0."
                         End If

@@ -180,8 +180,7 @@ Public Class TelmateInterface
 
         Response = TelmatePhoneService.DebitRefund(MakeAuthObject(), Entity.PhoneInterfaceResidentID, CStr(InterfaceTransID))
         ' Branch order matters: duplicates are checked before the zero-amount case. A failed,
-        ' non-duplicate response with a positive amount matches none, so it stays Failure and
-        ' still commits.
+        ' non-duplicate response matches none, so it stays Failure and still commits.
         If Response.Success AndAlso Response.RefundAmount > 0 Then
           Dim Trans As Transaction = Nothing
           TransactionID = Cards.BillInternal(Trans, Entity, Response.RefundAmount, "Phone Time Refund", Transaction.BillTypeEnum.PhoneTimeRefund, 0, 0, DateNow(), DateNow(), "", 0, 0, 0, True, 0, True, True, Nothing, 0)
@@ -196,7 +195,7 @@ Public Class TelmateInterface
         ElseIf Response.IsDuplicateTransaction Then
           TelmateResponse.CustomerResponse = TelmateResponse.CustomerUpdateResponses.Duplicate
           TelmateResponse.ErrorMessage = Response.ErrorMessage
-        ElseIf Response.RefundAmount <= 0 Then
+        ElseIf Response.Success AndAlso Response.RefundAmount <= 0 Then
           TelmateResponse.CustomerResponse = TelmateResponse.CustomerUpdateResponses.Success
           TelmateResponse.ErrorMessage = "Interface completed because refund amount was $0."
         End If
