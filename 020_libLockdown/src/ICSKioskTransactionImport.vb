@@ -59,8 +59,8 @@ Public Class ICSKioskTransactionImport
 		Dim streamReader As New IO.StreamReader(Me._FileName)
 
 		Dim doc As New Xml.XmlDocument
-		doc.LoadXml(XMLContent)
 		streamReader.Close()
+		doc.LoadXml(XMLContent)
 		Dim NL As XmlNodeList
 		Dim N As XmlNode
 		Dim ND As XmlNode
@@ -161,8 +161,8 @@ Public Class ICSKioskTransactionImport
 				End If
 
 			Catch ex As Exception
-				' Checks run in a fixed order: duplicate, blank ID, not found, inactive, negative
-				' amount. A zero amount for an active resident falls through to DatabaseError.
+				' Checks run in a fixed order: duplicate, blank ID, not found, inactive, amount not
+				' above zero. Anything else for an active resident falls through to DatabaseError.
 				If ex.Message = "Duplicate Transaction" Then
 					WriteConfirmationTransaction(PaymentID, InmateID, "FAIL", DepositAmount, FailureCodes.DuplicateTransaction)
 				Else
@@ -176,7 +176,7 @@ Public Class ICSKioskTransactionImport
 							If Not Entity.IsActive Then
 								WriteConfirmationTransaction(PaymentID, InmateID, "FAIL", DepositAmount, FailureCodes.InmateInactive)
 							Else
-								If DepositAmount < 0 Then
+								If DepositAmount <= 0 Then
 									WriteConfirmationTransaction(PaymentID, InmateID, "FAIL", DepositAmount, FailureCodes.InvalidAmount)
 								Else
 									WriteConfirmationTransaction(PaymentID, InmateID, "FAIL", DepositAmount, FailureCodes.DatabaseError)
