@@ -110,6 +110,8 @@ Public Class ILEADSBalanceConversion
                 db.CommitTransaction()
             Catch ex As Exception
                 db.RollbackTransaction()
+                da.Dispose()
+                cn.Close()
                 Throw ex.GetBaseException()
             End Try
         End If
@@ -144,8 +146,8 @@ Public Class ILEADSBalanceConversion
         ' Balances that round to zero or less are stored as 0. For example, "0.40" becomes 0. A
         ' positive string is kept unrounded, so "12.75" later gives 1275 cents.
         If Not (intBalance * 100 > 0) Then
+            If IsNumeric(entry.Balance) AndAlso CDbl(entry.Balance) < 0 Then _DebtTotal += CInt(CDbl(entry.Balance) * 100)
             entry.Balance = CStr(0)
-            _DebtTotal += CInt(CDbl(entry.Balance) * 100)
         End If
 
         ' Matches on the sheet's ID column first, then on the booking number against BookingID.
