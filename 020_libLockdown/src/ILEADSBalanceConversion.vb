@@ -81,8 +81,8 @@ Public Class ILEADSBalanceConversion
         Dim ds As New DataSet()
         Dim row As DataRow
 
-        ' If the file cannot be opened or read, the error is swallowed. blnLoaded stays False, no
-        ' transaction is started, and Import returns an empty string.
+        ' If the file cannot be opened or read, the connection is closed and the error is
+        ' rethrown, so no transaction is started.
         Try
             cn.Open()
             da.Fill(ds, "Sheet1")
@@ -92,6 +92,8 @@ Public Class ILEADSBalanceConversion
                 cn.Close()
             Catch exClose As Exception
             End Try
+            da.Dispose()
+            Throw
         End Try
 
         If blnLoaded Then

@@ -87,6 +87,8 @@ Public Class ILEADSDebtConversion
                 cn.Close()
             Catch exClose As Exception
             End Try
+            da.Dispose()
+            Throw
         End Try
 
         ' All rows share one transaction. Any exception, including a bad amount cell, rolls back
@@ -105,6 +107,8 @@ Public Class ILEADSDebtConversion
                 db.CommitTransaction()
             Catch ex As Exception
                 db.RollbackTransaction()
+                da.Dispose()
+                cn.Close()
                 Throw ex.GetBaseException()
             End Try
         End If
