@@ -97,7 +97,7 @@ Public Class IVRCall
 
     Private Sub SetCallSeconds()
         Try
-            If DateDiff(DateInterval.Day, _row.DateCallEnd, _row.DateCallStart) < 7 Then
+            If DateDiff(DateInterval.Day, _row.DateCallStart, _row.DateCallEnd) < 7 Then
                 _row.CallSeconds = CInt(_row.DateCallEnd.Subtract(_row.DateCallStart).TotalSeconds)
                 ' An end before the start gives a length of 0, never a negative one.
                 If _row.CallSeconds < 0 Then _row.CallSeconds = 0
@@ -259,7 +259,7 @@ Public Class IVRCallList
             ' Matching is by IVRCallID, and only the first matching row is removed.
             If rowTarget.IVRCallID = value.IVRCallID Then
                 _table.Rows.Remove(rowTarget)
-                Exit For
+                Return True
             End If
         Next
     End Function
