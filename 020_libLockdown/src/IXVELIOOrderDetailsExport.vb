@@ -44,12 +44,8 @@ Public Class IXVELIOOrderDetailsExport
 
     Public Sub ExportBatchFile()
         ' The file name lacks the _J suffix KSDOCJUVOrderDetailsExport adds. Today's file is
-        ' deleted first, so a same-day rerun replaces it, and a rerun that finds nothing
-        ' leaves no file.
-        If System.IO.File.Exists(System.IO.Path.Combine(Globals.GlobalSettings.UserOptions.IXVELIOOrderExportFolder(), "BKPUSCTD" & Date.Now.ToString("MMddyyyy"))) Then
-            System.IO.File.Delete(System.IO.Path.Combine(Globals.GlobalSettings.UserOptions.IXVELIOOrderExportFolder(), "BKPUSCTD" & Date.Now.ToString("MMddyyyy")))
-        End If
-
+        ' overwritten only when a new one is written, so a same-day rerun replaces it, and a
+        ' rerun that finds nothing leaves the earlier file in place.
         Me._FileName = System.IO.Path.Combine(Globals.GlobalSettings.UserOptions.IXVELIOOrderExportFolder(), "BKPUSCTD" & Date.Now.ToString("MMddyyyy"))
 
 

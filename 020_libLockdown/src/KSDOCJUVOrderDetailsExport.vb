@@ -44,12 +44,8 @@ Public Class KSDOCJUVOrderDetailsExport
 
     Public Sub ExportBatchFile()
         ' The file name differs from the one IXVELIOOrderDetailsExport builds only by the _J
-        ' suffix. Today's file is deleted first, so a same-day rerun replaces it, and a rerun
-        ' that finds nothing leaves no file.
-        If System.IO.File.Exists(System.IO.Path.Combine(Globals.GlobalSettings.UserOptions.KSDOCJUVOrderExportFolder(), "BKPUSCTD" & Date.Now.ToString("MMddyyyy") & "_J")) Then
-            System.IO.File.Delete(System.IO.Path.Combine(Globals.GlobalSettings.UserOptions.KSDOCJUVOrderExportFolder(), "BKPUSCTD" & Date.Now.ToString("MMddyyyy") & "_J"))
-        End If
-
+        ' suffix. Today's file is overwritten only when a new one is written, so a same-day
+        ' rerun replaces it, and a rerun that finds nothing leaves the earlier file in place.
         Me._FileName = System.IO.Path.Combine(Globals.GlobalSettings.UserOptions.KSDOCJUVOrderExportFolder(), "BKPUSCTD" & Date.Now.ToString("MMddyyyy") & "_J")
 
 
