@@ -314,7 +314,7 @@ Public Class IXVELIOResidentImport
         ' Close any active residents no longer found in the import file.
         For Each Resident As FinancialEntity In Me._ActiveInmates
             If Me._FoundInmates.Contains(Resident.ResidentIDString) = False Then
-                ' A failed release is ignored so the remaining residents are still processed.
+                ' A failed release is logged and the remaining residents are still processed.
                 Try
                     ' Indigent residents are released only once their account is more than 24
                     ' hours old. One opened at 09:00 is kept until 09:00 the next day.
@@ -324,7 +324,7 @@ Public Class IXVELIOResidentImport
                         If Resident.DateOpened.AddHours(24) < DateTime.Now Then Resident.ReleaseResidentOrig(FinancialEntity.ResidentReleaseType.Unknown, "", "",, False,,, DateTime.Now, DateTime.Now, "", 0, 0, Nothing, GlobalSettings.UserOptions.AutoPaymentRefundEnabled)
                     End If
                 Catch ex As Exception
-
+                    EventLogEntry(Me.GetType, "Release of resident " & Resident.ResidentIDString & " failed: " & ex.Message, EventLogType.Error)
                 End Try
             End If
         Next
