@@ -223,7 +223,8 @@ Public Class IXVELIOResidentImport
           AndAlso Parseline.Location2.Trim = Resident.Location2.Trim _
           AndAlso Parseline.Location3.Trim = Resident.Location3.Trim _
           AndAlso Parseline.Location4.Trim = Resident.Location4.Trim _
-          AndAlso CDate(Parseline.DateofBirth) = Resident.Birthday _
+          AndAlso (Not IsDate(Parseline.DateofBirth) OrElse CDate(Parseline.DateofBirth) = Resident.Birthday) _
+          AndAlso If(Parseline.Race.Trim.Length > 0, Parseline.Race.Trim = CInt(Resident.EthnicCode).ToString, Resident.EthnicCode = FinancialEntity.EthnicGroupEnum.Unspecified) _
           AndAlso Parseline.Sex = Resident.Gender Then
 
             If Parseline.Street.Trim = Contact.HomeStreet.Trim _
