@@ -144,7 +144,7 @@ Public Class CSGPhoneInterface
         End If
 
         ' Balance in dollars to cents, so "12.50" becomes 1250.
-        Dim RefundAmount As Integer = Integer.Parse(CDbl(Decimal.Parse(response.balance)) * 100)
+        Dim RefundAmount As Integer = CInt(Math.Round(Decimal.Parse(response.balance) * 100D))
 
         If RefundAmount > 0 Then
 

@@ -102,7 +102,7 @@ Public Class CSGRestService
         Try
             Dim ResidentId As String = PhoneInterfaceResidentID
             Dim response = ResidentBalance(ResidentId)
-            RaiseEvent BalanceReceived(ResidentIDString, Integer.Parse(CDbl(Decimal.Parse(response.balance)) * 100))
+            RaiseEvent BalanceReceived(ResidentIDString, CInt(Math.Round(Decimal.Parse(response.balance) * 100D)))
         Catch ex As Exception
         End Try
     End Sub
