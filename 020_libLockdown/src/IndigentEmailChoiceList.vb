@@ -144,6 +144,7 @@ Public Class IndigentEmailChoiceList
                     ' Rows.Remove detaches the row instead of marking it Deleted, so a later save
                     ' sends no delete for it.
                     .Rows.Remove(foundRow)
+                    Remove = True
                     Exit For
                 End If
             Next
