@@ -116,6 +116,7 @@ Public Class InitialEagleImport
             End Try
         End Try
         Dim Count As Integer
+        If Not SuccessOpen Then Return False
         Try
             Count = 0
             For Each Row As DataRow In EagleData.Tables(0).Rows
@@ -129,6 +130,8 @@ Public Class InitialEagleImport
         Catch ex As Exception
             result = False
             Throw
+        Finally
+            Conn.Close()
         End Try
         Return result
     End Function
@@ -329,7 +332,10 @@ Public Class InitialEagleImport
             ResidentEntities.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, row(EagleFormat.ID))
         End If
         If ResidentEntities.Count > 0 Then
-            If ResidentEntities.Item(0).GetPrimaryAccountBalance = row(EagleFormat.Balance) * 100 Then
+            Dim FileBalance As Double = DBToDouble(row(EagleFormat.Balance))
+            Dim ExpectedCents As Long = 0
+            If FileBalance >= 0 Then ExpectedCents = CInt(FileBalance * 100)
+            If ResidentEntities.Item(0).GetPrimaryAccountBalance = ExpectedCents Then
                 result = True
             End If
         End If
