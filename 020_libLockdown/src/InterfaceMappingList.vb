@@ -214,6 +214,7 @@ Public Class InterfaceMappingList
                     ' Rows.Remove takes the row out of the table rather than marking it Deleted,
                     ' so a later adapter update has no delete to send for it.
                     _table.Rows.Remove(row)
+                    Remove = True
                     Exit For
                 End If
             End With
