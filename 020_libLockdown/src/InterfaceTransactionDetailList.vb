@@ -197,9 +197,9 @@ Public Class InterfaceTransactionDetailList
 
         ' The date and bank account parameters added above are not passed on here. The
         ' ByDateAndBankAccountID branch of the three-argument overload adds no parameters of its
-        ' own, so it runs with the ones already set on the shared Database object. Passing True
-        ' clears the list first.
-        DBFind(True, Type, Value)
+        ' own, so it runs with the ones already set on the shared Database object. The caller's
+        ' ClearRecords flag is passed on to decide whether the list is cleared first.
+        DBFind(ClearRecords, Type, Value)
 
         Return Retval
 
@@ -393,7 +393,10 @@ Public Class InterfaceTransactionDetailList
         ' row with the same TransactionID is removed, not just one.
         For i = _table.Rows.Count - 1 To 0 Step -1
             Row = CType(_table.Rows(i), dsInterfaceTransactionDetails.InterfaceTransactionDetailsRow)
-            If Row.TransactionID = value.TransactionID Then _table.Rows.Remove(Row)
+            If Row.TransactionID = value.TransactionID Then
+                _table.Rows.Remove(Row)
+                Retval = True
+            End If
         Next
 
         Return Retval
