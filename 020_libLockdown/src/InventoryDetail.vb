@@ -323,6 +323,7 @@ Public Class InventoryDetail
             _row.UnitsReceived = Value
 
             _row.QtyReceived = _row.UnitsReceived * _row.SalePiecesPerUnit
+            CalculateUnitPriceRcv()
             CalculateVendorPriceRcv()
         End Set
     End Property
@@ -594,7 +595,7 @@ Public Class InventoryDetail
     Public ReadOnly Property ResidentTaxAmountShipped() As Integer
         Get
             Dim TempTaxAmountShipped As Integer = 0
-            If _row.QtyShipped > 0 Then
+            If _row.QtyShipped > 0 AndAlso _row.QtyOrdered <> 0 Then
                 TempTaxAmountShipped += (_row.TaxAmount / _row.QtyOrdered) * _row.QtyShipped
                 TempTaxAmountShipped += (_row.TaxAmount2 / _row.QtyOrdered) * _row.QtyShipped
                 TempTaxAmountShipped += (_row.TaxAmount3 / _row.QtyOrdered) * _row.QtyShipped
