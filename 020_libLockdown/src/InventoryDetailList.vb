@@ -64,7 +64,7 @@ Public Class InventoryDetailList
                                         ByRef TaxCredits As Long, _
                                         ByVal SeparateCredits As Boolean) As Long
 
-        Return GetResidentTotals(SelectCriteria, SubTotal, Taxes, Total, ItemCount, ZeroCounts, Tax1Total, Tax2Total, Tax3Total, Tax4Total, OrderCredits, TaxCredits, False, False, 0, 0)
+        Return GetResidentTotals(SelectCriteria, SubTotal, Taxes, Total, ItemCount, ZeroCounts, Tax1Total, Tax2Total, Tax3Total, Tax4Total, OrderCredits, TaxCredits, SeparateCredits, False, 0, 0)
     End Function
 
     ''' <summary>
@@ -1038,6 +1038,7 @@ Public Class InventoryDetailList
         Dim p As Product
         Dim idtl As InventoryDetail
         Dim QtyTotal As Integer
+        Dim CostUpdates As New Hashtable
 
         'DONE need to handle credits gotten from filtering - CAP instead of subtract?
         ProductQtys = New Hashtable
@@ -1120,7 +1121,7 @@ Public Class InventoryDetailList
                     ' This is the cost per sale piece. Example: an amount of 1200 for 2 purchase
                     ' units of 12 pieces each gives 1200 / 24 = 50.
                     ip.LastCost = (idtl.UnitRcvTotalAmount / (idtl.QtyReceived * idtl.SalePiecesPerUnit))
-                    ip.DBUpdate()
+                    CostUpdates(p.ProductID) = ip
                 End If
             End If
 
@@ -1134,6 +1135,9 @@ Public Class InventoryDetailList
         Try
 
             Database.JoinTransaction()
+            For Each costItem As InventoryProduct In CostUpdates.Values
+                costItem.DBUpdate()
+            Next
             'total rows being sent to adjust inventory
             GetResidentTotals("", SubTotal, Taxes, Total, ItemCount, True)
 
@@ -1401,7 +1405,7 @@ Public Class InventoryDetailList
                 ' setting its RowState to Deleted. Only the first row with a matching ID is
                 ' removed.
                 _table.Rows.Remove(mt)
-                Exit For
+                Return True
             End If
         Next
     End Function
