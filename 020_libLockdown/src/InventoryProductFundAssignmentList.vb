@@ -161,6 +161,7 @@ Public Class InventoryProductFundAssignmentList
                 ' enumerated. Rows.Remove takes the row out of the table entirely instead of
                 ' marking it Deleted.
                 _table.Rows.Remove(row)
+                Remove = True
                 Exit For
             End If
         Next
