@@ -131,6 +131,8 @@ Public Class InvoiceDetailList
         Next
 
         For Each InvoiceID As Integer In AllInvoiceIDs
+            CommissionList.Clear()
+            ItemsList.Clear()
             CurrentTax1ItemSubtotal = 0
             CurrentTax3ItemSubtotal = 0
             CurrentTax2ItemSubtotal = 0
@@ -272,8 +274,9 @@ Public Class InvoiceDetailList
                             CurrentCommissionExemptAmount = 0
                             If CommissionList.Count > 1 Then
                                 ' CurrentInvoiceItemList collects quoted invoice IDs for the
-                                ' ByMultipleInvoiceIDs query, for example "'12', '15'". A credit
-                                ' key still adds Row.InvoiceID, not the credit invoice ID.
+                                ' ByMultipleInvoiceIDs query, one per key of the current invoice,
+                                ' for example "'12', '12'". A credit key still adds Row.InvoiceID,
+                                ' not the credit invoice ID.
                                 CurrentInvoiceItemList &= ", '" & Row.InvoiceID & "'"
                             Else
                                 CurrentInvoiceItemList = "'" & Row.InvoiceID & "'"

@@ -223,4 +223,41 @@ Public Class CommissaryTests
         Assert.Equal(New Date(2026, 3, 2), Saved.Item(0).DateFinalized)
     End Sub
 
+    ''' <summary>
+    ''' Two invoices of 10.00 each at 10% commission, totalled together as the commission reports
+    ''' total them: 2.00 of commission, each invoice counted once.
+    ''' </summary>
+    <Fact>
+    Public Sub CommissionOverTwoInvoicesCountsEachInvoiceOnce()
+        Dim Candy As Product = NewProduct("CANDY", 0)
+        Dim Prices As PriceList = NewPriceList("Commission")
+        NewPrice(Prices, Candy, 1000, 0)
+        ' The sites' prices loaded, the onsite customer (whose rates new prices take) left as it was.
+        Dim Onsite As CustomerDetail = Globals.GlobalSettings.OnsiteCustomerDetail
+        Dim Site As FinancialEntity = New FinancialEntityList().NewEntity
+        Site.Name = "COMMISSION SITE"
+        Site.EntityGroup = FinancialEntity.EntityGroupEnum.CustomerSite
+        Site.OpenEntity(Globals.GlobalSettings.Database, 0, Transaction.AddTypeEnum.Cash, "")
+        Dim Detail As New CustomerDetail With {.EntityID = Site.EntityID, .PriceListID = Prices.PriceListID}
+        Detail.DBNew()
+        Globals.GlobalSettings.LoadCustomerSites()
+        Globals.GlobalSettings.OnsiteCustomerDetail = Onsite
+        Dim Lines As New InvoiceDetailList
+        For i As Integer = 1 To 2
+            Dim Invoice As New Invoice With {.Reference = "COM-" & Guid.NewGuid.ToString("N").Substring(0, 6), .CommissionPercent = 10000}
+            Invoice.DBNew()
+            Dim d As InvoiceDetail = Lines.NewInvoiceDetail
+            d.InvoiceID = Invoice.InvoiceID
+            d.ProductID = Candy.ProductID
+            d.CustomerSiteID = Site.EntityID
+            d.QtyOrdered = 1
+            d.QtyShipped = 1
+            d.ResidentPrice = 1000
+        Next
+
+        Dim Commission As Long
+        Lines.GetTotals("", 0, 0, 0, 0, 0, True, False, False, 0, Commission, True, True, 0, 0, 0, 0)
+        Assert.Equal(200L, Commission)
+    End Sub
+
 End Class
