@@ -499,12 +499,13 @@ Public Class InvoiceList
         For Each o In _table.Rows
             If o.InvoiceID = value.InvoiceID Then
                 ' Rows.Remove takes the row out of the table instead of marking it deleted, so a
-                ' later adapter update will not delete it from the database. Exit For is needed
-                ' because the loop would fail if it went on over the changed collection.
+                ' later adapter update will not delete it from the database. Returning at once is
+                ' needed because the loop would fail if it went on over the changed collection.
                 _table.Rows.Remove(o)
-                Exit For
+                Return True
             End If
         Next
+        Return False
     End Function
 
 
