@@ -186,7 +186,7 @@ Partial Public Class JPayIO
             Try
                 ' The bill and its interface record commit together. If either fails, both roll
                 ' back and the ID stays unrecorded, so a later feed can still credit it. The
-                ' failure is not reported here.
+                ' failure is logged and rethrown to the caller.
                 GlobalSettings.Database.JoinTransaction()
                 BillID = Me._JPayFund.BillInternal(Nothing,
                                                    ResidentEntity,
@@ -221,6 +221,8 @@ Partial Public Class JPayIO
                 GlobalSettings.Database.CommitTransaction()
             Catch ex As Exception
                 GlobalSettings.Database.RollbackTransaction()
+                modMisc.EventLogEntry(Me.GetType(), "JPay deposit " & ImportLine.TransactionID & " on line " & LineNumber.ToString & " was not credited: " & ex.ToString, EventLogType.Error)
+                Throw
             End Try
         End If
 

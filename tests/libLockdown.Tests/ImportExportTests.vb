@@ -295,4 +295,25 @@ Public Class ImportExportTests
         Assert.Equal("7.00", Fields(15))
     End Sub
 
+    ''' <summary>
+    ''' A JPay deposit for a known resident while no JPay fund is set up: it cannot be credited, so
+    ''' the import fails and the service keeps the file, instead of passing as done.
+    ''' </summary>
+    <Fact>
+    Public Sub JPayDepositThatCannotBeCreditedFailsTheImport()
+        Dim Resident As FinancialEntity = New FinancialEntityList().NewEntity
+        Resident.EntityGroup = FinancialEntity.EntityGroupEnum.Resident
+        Resident.ResidentIDString = "JP100"
+        Resident.LastName = "PAYNE"
+        Resident.FirstName = "JOE"
+        Resident.OpenEntity(Globals.GlobalSettings.Database, 0, Transaction.AddTypeEnum.Cash, "")
+        Globals.GlobalSettings.UserOptions.JPayFundID = 0
+
+        Dim FileName As String = Path.Combine(_Folder, "Deposits_0105.TXT")
+        File.WriteAllLines(FileName, {"J5001;MONEY;01/05/2026;JP100;2500;MARY PAYNE"})
+        Dim Import As New JPayIO With {.FileName = FileName}
+        Assert.ThrowsAny(Of Exception)(Sub() Import.Import(TFFileIOBase.FileLockParameters.Lock))
+        Assert.Equal(0L, CLng(Resident.GetPrimaryAccountBalance))
+    End Sub
+
 End Class
