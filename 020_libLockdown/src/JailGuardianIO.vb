@@ -172,12 +172,12 @@ Public Class JailGuardianIO
 
     Protected Overrides Function AfterImport() As String
 
-        ' Any failure in CloseInactive is discarded, so the log entry and ImportComplete still
-        ' happen.
+        ' Any failure in CloseInactive is passed on to the caller, so the log entry and
+        ' ImportComplete do not happen.
         Try
             CloseInactive()
         Catch ex As Exception
-
+            Throw
         End Try
         If _UpdatedOrClosed > 0 Then EventLogEntry(Me.GetType, "Jail Guardian Interface updated or closed " & _UpdatedOrClosed.ToString & " accounts.", EventLogType.Information)
         RaiseEvent ImportComplete()
@@ -295,19 +295,22 @@ Public Class JailGuardianIO
         If Resident Is Nothing OrElse Resident.IsNew Then
             Out = False
         Else
-            ' All fields except the SSN are compared case-insensitively.
-            If String.Compare(Resident.BookingID, LineData.InternalBookingID, True) <> 0 OrElse
-            String.Compare(Resident.ResidentIDString, LineData.InmateID, True) <> 0 OrElse
-            String.Compare(Resident.FirstName, LineData.FirstName, True) <> 0 OrElse
-            String.Compare(Resident.LastName, LineData.LastName, True) <> 0 OrElse
-            String.Compare(Resident.MiddleName, LineData.MiddleName, True) <> 0 OrElse
-            String.Compare(Resident.Location1, LineData.Location1, True) <> 0 OrElse
-            String.Compare(Resident.Location2, LineData.Location2, True) <> 0 OrElse
-            String.Compare(Resident.Location3, LineData.Location3, True) <> 0 OrElse
-            String.Compare(Resident.Location4, LineData.Location4, True) <> 0 OrElse
+            ' All text fields except the SSN are compared case-insensitively.
+            If String.Compare(Resident.BookingID, If(LineData.InternalBookingID.Length = 0, LineData.InmateID.Trim, LineData.InternalBookingID.Trim), True) <> 0 OrElse
+            String.Compare(Resident.ResidentIDString, LineData.InmateID.Trim, True) <> 0 OrElse
+            String.Compare(Resident.FirstName, LineData.FirstName.Trim, True) <> 0 OrElse
+            String.Compare(Resident.LastName, LineData.LastName.Trim, True) <> 0 OrElse
+            String.Compare(Resident.MiddleName, LineData.MiddleName.Trim, True) <> 0 OrElse
+            String.Compare(Resident.SurName, LineData.Suffix.Trim, True) <> 0 OrElse
+            String.Compare(Resident.Location1, LineData.Location1.Trim, True) <> 0 OrElse
+            String.Compare(Resident.Location2, LineData.Location2.Trim, True) <> 0 OrElse
+            String.Compare(Resident.Location3, LineData.Location3.Trim, True) <> 0 OrElse
+            String.Compare(Resident.Location4, LineData.Location4.Trim, True) <> 0 OrElse
+                Resident.PrivilegeLevel <> LineData.PrivilegeLevel OrElse
+                If(LineData.Race.Trim.Length > 0, IsNumeric(LineData.Race) AndAlso Resident.EthnicCode <> CInt(LineData.Race), Resident.EthnicCode <> FinancialEntity.EthnicGroupEnum.Unspecified) OrElse
                 Date.Compare(Resident.BookInDate, LineData.BookinDate) <> 0 OrElse
                 Date.Compare(Resident.Birthday, LineData.DateofBirth) <> 0 OrElse
-                String.Compare(Resident.Gender, LineData.Sex, True) <> 0 OrElse
+                String.Compare(Resident.Gender, If(String.Compare(LineData.Sex.Trim, "F", True) = 0, "F", "M"), True) <> 0 OrElse
                 Resident.SocialSecurityID <> LineData.SSN Then
                 Out = False
             Else
@@ -322,7 +325,7 @@ Public Class JailGuardianIO
             End If
         End If
         If Out Then
-            _FoundInmates.Add(LineData.InmateID)
+            _FoundInmates.Add(Resident.ResidentIDString)
         Else
             ' The counter includes newly created residents as well as changed ones.
             _UpdatedOrClosed += 1
