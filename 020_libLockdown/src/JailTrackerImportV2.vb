@@ -182,15 +182,17 @@ Public Class JailTrackerImportV2
                     FinancialEntity.PhoneOrderID = ImportLine.BookingID.Trim
                 End If
 
-                FinancialEntity.Birthday = ImportLine.Birthday
+                ' A birthday that failed to parse is 1 January 1900 and leaves the stored one as is.
+                If ImportLine.Birthday <> #01/01/1900# Then
+                    FinancialEntity.Birthday = ImportLine.Birthday
+                End If
                 FinancialEntity.DOCNumber = ImportLine.DOCNumber
 
                 If GlobalSettings.UserOptions.JailTrackerV2AutogeneratePINs() Then
                     ' A PIN is generated only when none is set, using the birthday assigned above:
-                    ' 7 March gives "0307". A birthday that failed to parse is 1 January 1900 here
-                    ' and gives "0101".
+                    ' 7 March gives "0307". No PIN is generated when the birthday failed to parse.
                     If FinancialEntity.PhonePassword = 0 Then
-                        If IsDate(ImportLine.Birthday) Then
+                        If ImportLine.Birthday <> #01/01/1900# Then
                             FinancialEntity.PhonePassword = String.Concat(New String() {FinancialEntity.Birthday.Month.ToString.PadLeft(2, CChar("0")), FinancialEntity.Birthday.Day.ToString.PadLeft(2, CChar("0"))}).ToString()
                         End If
                     End If
