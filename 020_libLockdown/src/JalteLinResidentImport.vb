@@ -95,7 +95,7 @@ Public Class JalteLinResidentImport
       Resident.Location3 = Entry.Cell.Trim
       Resident.Location4 = Entry.Bed.Trim
       Resident.EntityGroup = FinancialEntity.EntityGroupEnum.Resident
-      If IsDate(Entry.DOB) Then Resident.Birthday = Entry.DOB
+      If Entry.DOB <> Date.MinValue Then Resident.Birthday = Entry.DOB
       Resident.SocialSecurityID = Entry.SSN
 
       ' New accounts are opened with the Import add type. Existing accounts are saved first and
@@ -170,13 +170,13 @@ Public Class JalteLinResidentImport
     Import.Cell = S(6).Trim(""""c)
     Import.Bed = S(7).Trim(""""c)
     Dim str As String = S(8).Trim(""""c)
-    ' An 8-character yyyyMMdd value such as "19850314" is rebuilt as "03/14/1985" for CDate. Any
+    ' An 8-character yyyyMMdd value such as "19850314" is split into year, month and day. Any
     ' other length leaves DOB at its default.
     If str.Length = 8 Then
       Dim year = str.Substring(0, 4)
       Dim month = str.Substring(4, 2)
       Dim day = str.Substring(6, 2)
-      Import.DOB = CDate(month & "/" & day & "/" & year)
+      Import.DOB = New Date(CInt(year), CInt(month), CInt(day))
     End If
     Import.Gender = S(9).Trim(""""c)
     Import.EthnicGroup = S(10).Trim(""""c)
