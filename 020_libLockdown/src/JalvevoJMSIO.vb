@@ -179,13 +179,13 @@ Public Class JalvevoJMSIO
 
                 sBirth = Line.Substring(JalvevoImportFormat.Birthday_Start, JalvevoImportFormat.Birthday_Length)
                 ' Always true because Substring returns exactly 8 characters. The yyyyMMdd text is
-                ' rearranged to MM/dd/yyyy before it is converted to Date.
+                ' split into year, month and day parts that build the Date.
                 If sBirth.Length = 8 Then
                     sYear = sBirth.Substring(0, 4)
                     sMonth = sBirth.Substring(4, 2)
                     sDay = sBirth.Substring(6, 2)
 
-                    Result.Birthday = sMonth & "/" & sDay & "/" & sYear
+                    Result.Birthday = New Date(CInt(sYear), CInt(sMonth), CInt(sDay))
                 End If
             End If
 
@@ -289,7 +289,7 @@ Public Class JalvevoJMSIO
     End Function
 
     ''' <summary>
-    ''' Record layout: the ID is zero-padded to 8, then an 11-character yyMMddhh:mm stamp with a
+    ''' Record layout: the ID is zero-padded to 8, then an 11-character yyMMddHH:mm stamp with a
     ''' literal colon. After that come the quantity padded to 3 and the total padded to 6, then C or
     ''' D. PadLeft never truncates, so longer values widen the line.
     ''' </summary>
@@ -299,7 +299,7 @@ Public Class JalvevoJMSIO
 
         _FileContents.Append(Resident.ResidentIDString.PadLeft(JalvevoExportLengths.ID, "0"))
 
-        _FileContents.Append(String.Format("{0:yyMMddhh:mm}", DateTime.Now))
+        _FileContents.Append(String.Format("{0:yyMMddHH':'mm}", DateTime.Now))
 
         If InvoiceDetails.Count > 0 Then
 
