@@ -540,8 +540,9 @@ Public Class JobAssignment : Inherits TableBase
                 GlobalSettings.Database.CommitTransaction()
             Catch ex As System.Exception
                 ' Any failure rolls back both the termination and the new row, and the exception
-                ' is not rethrown.
+                ' is rethrown.
                 GlobalSettings.Database.RollbackTransaction()
+                Throw
             End Try
         Else
             Throw New System.Exception("No paygrade exists for promotion/demotion.")
@@ -620,9 +621,9 @@ Public Class JobAssignment : Inherits TableBase
 
             If GlobalSettings.UserOptions.PayrollMethod("") = Transaction.PayrollType.ByJobAssignmentFixedMonth And PriorAssignments IsNot Nothing Then
                 ' Runs only under the fixed-month payroll method and only when a neighbour list is
-                ' given. StartDate and EndDate now hold this assignment's clipped range, so the
-                ' neighbouring assignments are measured over that range, not over the whole
-                ' period.
+                ' given. StartDate and EndDate now hold this assignment's clipped range, but the
+                ' neighbouring assignments are measured over the whole period, not over that
+                ' range.
                 Dim PriorDays As Integer
                 Dim NextDays As Integer
 
@@ -633,11 +634,11 @@ Public Class JobAssignment : Inherits TableBase
                 ' but the other four would be cut off.
 
                 ' get the number of days on a prior assignment until the start date of this one.
-                PriorDays = GetPriorAssignmentDays(StartDate, EndDate, PriorAssignments)
+                PriorDays = GetPriorAssignmentDays(StartPeriodStart, StartPeriodEnd, PriorAssignments)
 
                 ' Also want to count physical days worked after the end of this assignment
                 ' This is effectively for taking into account the WV 30-day deduction
-                NextDays = GetAfterAssignmentDays(StartDate, EndDate, PriorAssignments)
+                NextDays = GetAfterAssignmentDays(StartPeriodStart, StartPeriodEnd, PriorAssignments)
 
                 ' Caps the combined days at 30 by giving this assignment only what is left.
                 ' Example: 12 prior days and 22 current days total 34, so the current count
@@ -720,7 +721,7 @@ Public Class JobAssignment : Inherits TableBase
                     ' Find the last day of the month we are working on
                     sMonth = CurrentDay.Month
                     sDays = DateTime.DaysInMonth(CurrentDay.Year, CurrentDay.Month)      'days in the month we are working with
-                    sDayMonthEnd = CDate(sMonth & "/" & sDays & "/" & CurrentDay.Year)     'date of the last day in month we are working on
+                    sDayMonthEnd = New Date(CurrentDay.Year, sMonth, sDays)     'date of the last day in month we are working on
 
                     ' Now see when we should stop paying for this month (Pay Period End or Last Day of Month)
                     If sDayMonthEnd < FinalDay Then
