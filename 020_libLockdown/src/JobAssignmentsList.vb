@@ -179,11 +179,11 @@ Public Class JobAssignmentsList
                         AlreadyPaidWarnings &= findEntity.ResidentIDString _
                             & "   " & findEntity.Name _
                             & "   " & Residents.Find(assignment.JobID).Name _
-                            & " (" & Grades.Find(assignment.JobPayGradeID).Name & ") " _
+                            & " (" & Grades.Find(assignment.JobPayGradeID)?.Name & ") " _
                             & detail.PayPeriodStartDate.ToShortDateString() & " to " _
                             & detail.PayPeriodEndDate.ToShortDateString() & vbNewLine
                     Else
-                        AlreadyPaidWarnings &= "UNKNOWN RESIDENT Payroll Transaction: " & CStr(detail.TransactionID)
+                        AlreadyPaidWarnings &= "UNKNOWN RESIDENT Payroll Transaction: " & CStr(detail.TransactionID) & vbNewLine
                     End If
                     ' The assignment is removed after its warning is written. Exit For stops at
                     ' the first matching transaction, so each assignment gives at most one
@@ -631,9 +631,9 @@ Public Class JobAssignmentsList
                 grade = grades.Find(ua.JobPayGradeID)
                 ' Only monthly-type grades with both a monthly and a daily rate above zero add to
                 ' a resident's day count.
-                If (grade.PayType = JobPayGrade.PayTypes.MonthsOverrideable _
+                If Not grade Is Nothing AndAlso ((grade.PayType = JobPayGrade.PayTypes.MonthsOverrideable _
                         Or grade.PayType = JobPayGrade.PayTypes.MonthsAssigned) _
-                        And (grade.PayRateMonthly > 0 And grade.PayRateDaily > 0) Then
+                        And (grade.PayRateMonthly > 0 And grade.PayRateDaily > 0)) Then
                     days += ua.AssignedDaysInPeriod(StartDate, EndDate)
                 End If
 
@@ -775,7 +775,7 @@ Public Class JobAssignmentsList
                 ' Only the first row with a matching JobAssignmentID is removed.
                 If drow.JobAssignmentID = value.JobAssignmentID Then
                     Me._table.Rows.Remove(drow)
-                    Exit For
+                    Return True
                 End If
             Next
         End If
