@@ -496,7 +496,7 @@ Public Class JobPayGradesList
                 ' Rows.Remove drops the row without marking it Deleted, so nothing is left for
                 ' a data adapter to delete. Only the first match is removed.
                 _table.Rows.Remove(row)
-                Exit For
+                Return True
             End If
         Next
     End Function
