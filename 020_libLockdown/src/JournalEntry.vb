@@ -175,6 +175,7 @@ Public Class JournalEntry
         Dim Account As Account
         AccountS = GlobalSettings.GetAccountList
         Dim db As Database = GlobalSettings.Database
+        Try
         ' Loads the account into the shared pooled list, replacing its contents. Only the
         ' first match is used.
         AccountS.DBFind(True, AccountList.DBFindEnum.AccountID, AccountID)
@@ -193,7 +194,9 @@ Public Class JournalEntry
         UpdateAccountBalance(Account)
 
 
-        AccountS.Clear() : AccountS.PoolLock = False
+        Finally
+            AccountS.Clear() : AccountS.PoolLock = False
+        End Try
     End Sub
     Private Sub UpdateAccountBalance(ByVal Acct As Account)
         ' Follows the account's normal side. For example, with a balance of 100.00, a debit of
