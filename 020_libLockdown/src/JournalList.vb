@@ -95,6 +95,7 @@ Public Class JournalList
             FilterString.Append("TransactionID NOT IN " & sTransList)
             sTransArray(I) = sTransList
         Next
+        DeactivateFilter()
         Return sTransArray
     End Function
 
@@ -279,7 +280,9 @@ Public Class JournalList
             ' Rows.Remove detaches the row instead of marking it Deleted, so this affects only
             ' the in-memory table.
             _table.Rows.Remove(foundrow)
+            Return True
         End If
+        Return False
     End Function
 
     Public Overrides Function GetEnumerator() As IEnumerator(Of JournalEntry)
