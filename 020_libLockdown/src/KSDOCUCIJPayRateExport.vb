@@ -212,7 +212,7 @@ Public Class KSDOCJUVCreditDetailsExport
                             Next
                             ' This writes the tax line for the last group, which the loop
                             ' never closes itself.
-                            If Taxes <> 0 Then
+                            If Taxes <> 0 AndAlso RecCount > 1 Then
                                 _OrderDetails.Append("""" & CustomerEntity.SSNString.Trim & """" & ",")
                                 _OrderDetails.Append("""" & PreviousDate.ToString("yyyy") & """" & ",")
                                 _OrderDetails.Append("""" & PreviousDate.ToString("MM") & """" & ",")
