@@ -142,12 +142,13 @@ Public Class KioskTransactionBondRelationshipList
             ' Matches on the identity ID, which is negative for rows created here and not yet
             ' saved.
             If Row.KioskTransactionBondRelationhipID = value.KioskTransactionBondRelationhipID Then
-                ' Exit For stops the loop from going on over a collection it has just changed.
+                ' Return stops the loop from going on over a collection it has just changed.
                 ' Rows.Remove drops the row from the table rather than marking it Deleted.
                 _table.Rows.Remove(Row)
-                Exit For
+                Return True
             End If
         Next
+        Return False
     End Function
 
     Public Overrides Function GetEnumerator() As System.Collections.Generic.IEnumerator(Of KioskTransactionBondRelationship)
