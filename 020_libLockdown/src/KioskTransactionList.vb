@@ -252,6 +252,7 @@ Public Class KioskTransactionList
                 ' Exit For must follow, because continuing a For Each over a collection that has
                 ' just changed throws.
                 _table.Rows.Remove(row)
+                Remove = True
                 Exit For
             End If
         Next
