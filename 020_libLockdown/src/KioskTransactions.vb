@@ -141,7 +141,7 @@ Public Class KioskTransactions
         il.Qty50 = fields(TFKioskTransFormat.Qty50)
         il.Qty100 = fields(TFKioskTransFormat.Qty100)
         il.Comment = fields(TFKioskTransFormat.Comment)
-        il.Depositor = fields(TFKioskTransFormat.Depositor)
+        il.Depositor = If(fields.GetUpperBound(0) >= TFKioskTransFormat.Depositor, fields(TFKioskTransFormat.Depositor), "")
         Return il
     End Function
 
