@@ -157,10 +157,10 @@ Public Class KitProductsList
 
         For Each row In _table.Rows
             If row.KitProductLineID = value.KitProductLineID Then
-                ' Exit For must follow, because continuing the For Each after changing the
+                ' Return must follow, because continuing the For Each after changing the
                 ' collection throws.
                 _table.Rows.Remove(row)
-                Exit For
+                Return True
             End If
         Next
     End Function
