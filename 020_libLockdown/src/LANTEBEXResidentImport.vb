@@ -85,10 +85,10 @@ Public Class LANTEBEXResidentImport
             Resident.Location1 = LineData.Location1.Trim
             Resident.Location2 = LineData.Location2.Trim
             Resident.ResidentIDString = LineData.InmateID.Trim
-            If IsDate(LineData.BookinDate) Then
+            If LineData.BookinDate <> Date.MinValue Then
                 Resident.BookInDate = LineData.BookinDate
             End If
-            If IsDate(LineData.DateofBirth) Then Resident.Birthday = LineData.DateofBirth
+            If LineData.DateofBirth <> Date.MinValue Then Resident.Birthday = LineData.DateofBirth
             If Resident.IsNew Then
                 Resident.OpenEntity(GlobalSettings.Database, 0, Transaction.AddTypeEnum.Import, "IMPORTED", GlobalSettings.UserOptions.AdmitKitEnabled, Date.Now, Date.Now, , , , GlobalSettings.UserOptions.SecondAdmitKitEnabled)
             Else
@@ -116,8 +116,8 @@ Public Class LANTEBEXResidentImport
             String.Compare(Resident.MiddleName, LineData.MiddleName.Trim, True) = 0 AndAlso
             String.Compare(Resident.Location1, LineData.Location1.Trim, True) = 0 AndAlso
             String.Compare(Resident.Location2, LineData.Location2.Trim, True) = 0 AndAlso
-            (Not IsDate(LineData.DateofBirth) OrElse Resident.Birthday.ToShortDateString = LineData.DateofBirth.ToShortDateString) AndAlso
-            String.Compare(Resident.Gender.ToUpper, CStr(IIf(LineData.Gender.ToUpper = "F", "F", "M")), True) = 0 AndAlso
+            (LineData.DateofBirth = Date.MinValue OrElse Resident.Birthday.ToShortDateString = LineData.DateofBirth.ToShortDateString) AndAlso
+            String.Compare(Resident.Gender.ToUpper, CStr(IIf(LineData.Gender.Trim.ToUpper = "F", "F", "M")), True) = 0 AndAlso
             String.Compare(Resident.ResidentIDString, LineData.InmateID.Trim) = 0) OrElse Resident.IsActive = False Then
             ReturnValue = False
         Else
