@@ -200,11 +200,11 @@ Public Class LatticeDebitTimeIO
             ElseIf Globals.GlobalSettings.UserOptions.LatticeDOBSSNPINs("") = True Then
                 ' Birthday 03/07/85 and SSN "123-45-6789" give "030785" & "6789" = "0307856789";
                 ' needs at least 4 digits after removing dashes.
-                AResidentID = Resident.Birthday.ToString("MMddyy") & Resident.SocialSecurityID.Replace("-", "").Substring(Resident.SocialSecurityID.Trim.Replace("-", "").Length - 4)
+                AResidentID = Resident.Birthday.ToString("MMddyy") & Resident.SocialSecurityID.Trim.Replace("-", "").Substring(Resident.SocialSecurityID.Trim.Replace("-", "").Length - 4)
             ElseIf Globals.GlobalSettings.UserOptions.LatticeDOBSSNPINsV2("") = True Then
                 ' Birthday March 1985 and SSN "123-45-6789" give "0385" & "456789"; needs at least
                 ' 6 digits.
-                AResidentID = Resident.Birthday.ToString("MMyy") & Resident.SocialSecurityID.Replace("-", "").Substring(Resident.SocialSecurityID.Trim.Replace("-", "").Length - 6)
+                AResidentID = Resident.Birthday.ToString("MMyy") & Resident.SocialSecurityID.Trim.Replace("-", "").Substring(Resident.SocialSecurityID.Trim.Replace("-", "").Length - 6)
             ElseIf Globals.GlobalSettings.UserOptions.LatticeTALSALIADobAndResidentID("") Then
                 If AResidentID.Trim.Length > 4 Then
                     ' Takes the last 4 ID characters, e.g. "030785" & "4567".
@@ -219,7 +219,7 @@ Public Class LatticeDebitTimeIO
             If Globals.GlobalSettings.UserOptions.LatticeSSNAPIN("") Then
                 If Resident.SocialSecurityID.Trim.Replace("-", "").Length > 0 Then
                     ' SSN "123-45-6789" with length 8 gives "00456789"; needs at least 6 digits.
-                    ApinID = Resident.SocialSecurityID.Replace("-", "").Substring(Resident.SocialSecurityID.Trim.Replace("-", "").Length - 6).PadLeft(Globals.GlobalSettings.UserOptions.ICSEnforcerIDLength(""), "0"c)
+                    ApinID = Resident.SocialSecurityID.Trim.Replace("-", "").Substring(Resident.SocialSecurityID.Trim.Replace("-", "").Length - 6).PadLeft(Globals.GlobalSettings.UserOptions.ICSEnforcerIDLength(""), "0"c)
                 Else
                     ApinID = String.Empty
                 End If
