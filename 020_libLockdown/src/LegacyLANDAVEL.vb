@@ -218,12 +218,12 @@ Public Class LegacyLANDAVEL
 
     Protected Overrides Function AfterImport() As String
 
-        ' Release errors are swallowed so the counts are still logged and ImportComplete is
-        ' still raised.
+        ' Release errors are logged and not rethrown so the counts are still logged and
+        ' ImportComplete is still raised.
         Try
             Me.CloseInactive()
         Catch ex As Exception
-
+            EventLogEntry(Me.GetType, String.Format("Legacy LANDAVEL Interface stopped releasing inactive accounts after closing {0:N0}: {1}", _ClosedRecords, ex.Message), EventLogType.Error)
         End Try
         ' Logs only when something was added, updated or closed.
         If _UpdatedRecords + _ClosedRecords + _AddedRecords > 0 Then _
@@ -423,7 +423,7 @@ Public Class LegacyLANDAVEL
         End If
 
         If Equal = True Then
-            _FoundInmates.Add(LineData.InmateID)
+            _FoundInmates.Add(Resident.ResidentIDString)
         Else
 
         End If

@@ -282,7 +282,7 @@ Public Class MiriVelLANDAVELInterface
     ''' <summary>
     ''' Returns True only for an existing active resident whose fields and SSN match the line, and
     ''' whose existing primary contact has the same address. As a side effect, a True result also
-    ''' records the SO number in _FoundInmates.
+    ''' records the resident's stored SO number in _FoundInmates.
     ''' </summary>
     Private Function ResidentsAreEqual(ByVal LineData As ImportLine, ByVal Resident As FinancialEntity) As Boolean
         Dim result As Boolean = False
@@ -326,7 +326,7 @@ Public Class MiriVelLANDAVELInterface
             End If
         End If
 
-        If result = True Then _FoundInmates.Add(LineData.SONumber)
+        If result = True Then _FoundInmates.Add(Resident.ResidentIDString)
         Return result
     End Function
 
