@@ -97,7 +97,7 @@ Public Class Location
 	End Property
 
 	Protected Overrides Sub Validate()
-		If _row.Type < 0 Then Throw New ArgumentException("Type must be specified")
+		If _row.Type < 1 Then Throw New ArgumentException("Type must be specified")
 		If _row.Name.Length < 1 Then Throw New ArgumentException("Location Name must be specified.")
 	End Sub
 
@@ -283,7 +283,12 @@ Public Class LocationList
 	''' <remarks></remarks>
 	Public Overrides Sub Add(ByVal value As Location)
 		If value.GetType Is GetType(Location) Then
-			_table.AddLocationsRow(CType(value.DataRow, dsLocations.LocationsRow))
+			Dim addRow As dsLocations.LocationsRow = CType(value.DataRow, dsLocations.LocationsRow)
+			If addRow.RowState = DataRowState.Detached Then
+				_table.AddLocationsRow(addRow)
+			ElseIf addRow.Table IsNot _table Then
+				_table.ImportRow(addRow)
+			End If
 		Else
 			Throw New System.Exception("Bad data type")
 		End If
@@ -305,15 +310,17 @@ Public Class LocationList
 		Dim ldeleteRow As dsLocations.LocationsRow = Nothing
 		Dim drCurrent As dsLocations.LocationsRow
 		For Each drCurrent In _table.Rows
-			If drCurrent.LocationID = value.LocationID Then
+			If drCurrent.RowState <> DataRowState.Deleted AndAlso drCurrent.LocationID = value.LocationID Then
 				ldeleteRow = drCurrent
 				Exit For
 			End If
 		Next
 
 		If ldeleteRow IsNot Nothing Then
-			_table.Rows.Remove(ldeleteRow)
+			ldeleteRow.Delete()
+			Return True
 		End If
+		Return False
 	End Function
 
 	''' <summary>
