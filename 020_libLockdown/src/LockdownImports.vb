@@ -93,7 +93,7 @@ Public Class JPayV2IO
                             End If
                         End If
 
-                        ' Only the closed-resident case sends e-mail. Unknown residents,
+                        ' Closed residents and failed posts send e-mail. Unknown residents,
                         ' duplicates and bad amounts go to the event log alone.
                         If bOK = False Then
                             SendErrorEmail(sbErrors.ToString)
@@ -115,6 +115,8 @@ Public Class JPayV2IO
                                 GlobalSettings.Database.CommitTransaction()
                             Catch ex As Exception
                                 GlobalSettings.Database.RollbackTransaction()
+                                EventLogEntry(Me.GetType(), "Line " & LineNumber.ToString & " failed to post deposit " & Deposit.TransactionID & ": " & ex.ToString(), EventLogType.Error)
+                                SendErrorEmail("Line " & LineNumber.ToString & " failed to post deposit " & Deposit.TransactionID & " for resident " & Deposit.ResidentID & ": " & ex.Message)
                             End Try
                         End If
                     End If
@@ -137,9 +139,9 @@ Public Class JPayV2IO
 
         Deposit.TransactionID = strFields(JPayV2DepositFormat.TransactionID)
         Deposit.ResidentID = strFields(JPayV2DepositFormat.ResidentID)
-        ' Dollars become cents, so "12.50" gives 1250. CDec parses with the current culture, and
+        ' Dollars become cents, so "12.50" gives 1250. The amount parses with the invariant culture, and
         ' CLng rounds half-cents to even: 12.345 gives 1234.
-        Deposit.DepositAmount = CLng(CDec(strFields(JPayV2DepositFormat.TransferAmount)) * 100)
+        Deposit.DepositAmount = CLng(Decimal.Parse(strFields(JPayV2DepositFormat.TransferAmount), CultureInfo) * 100)
         Deposit.ResidentName = strFields(JPayV2DepositFormat.ResidentName)
 
         Return Deposit
@@ -259,7 +261,7 @@ Public Class CalrevelBatchOrderExport
             End If
 
             ' These are order-level totals over all details in cents. They feed the report item
-            ' and every exported line of this order.
+            ' and the order totals of every exported line of this order.
             Details.GetResidentTotals("", iSubTotal, iTaxes, iResidentSubTotal, iResidentTaxes, True)
             ' One report item is added per order that has customer entities, and NumberOfOrders
             ' counts those entities.
@@ -279,7 +281,7 @@ Public Class CalrevelBatchOrderExport
                 ' the next entity and the next order see every row.
                 Details.ActivateFilter("CustomerEntityID = " + CustomerEntity.CustomerEntityID.ToString, "", DataViewRowState.CurrentRows)
                 For Each Detail In Details
-                    AddExportLine(Order, Customer, CustomerEntity, Detail, iSubTotal, iTaxes, iResidentSubTotal, iResidentTaxes)
+                    AddExportLine(Order, Customer, CustomerEntity, Detail, iSubTotal, iTaxes, iATotal, iATaxes)
                 Next Detail
                 Details.DeactivateFilter()
             Next CustomerEntity
@@ -423,6 +425,8 @@ Public Class CalrevelBatchOrderExport
             If Invoices.Count < 2 Then
                 _CreditCustomerEntities.DBFind(True, CustomerEntityList.DBFindEnum.ByTransactionID, _CreditOrders(0).TransactionID)
             End If
+        Else
+            Return Nothing
         End If
 
         Return _CreditCustomerEntities.Find(CustomerEntityList.FindEnum.BySSNString, OrderEntity.SSNString)
