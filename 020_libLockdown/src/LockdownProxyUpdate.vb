@@ -12,6 +12,8 @@ Imports System.IO.Compression
 Public Class LockdownProxyService
     Implements ILockdownProxyService
 
+    Private Shared ReadOnly zipBuildLock As New Object
+
     ''' <summary>
     ''' Each service instance loads the settings and a site. An empty DefaultDatabaseName is passed
     ''' as "". If no site loads, site initialisation is skipped.
@@ -48,14 +50,11 @@ Public Class LockdownProxyService
 
             updatePath = GetUpdatePath(updateRequest.UpdateType)
             ' The zip goes in the parent of the update folder, e.g.
-            ' SharedUpdateFolder\Lockdown\..\Lockdown.zip, so CreateFromDirectory does not pack
-            ' the zip into itself.
-            zipPath = Path.Combine(updatePath, "..", updateRequest.UpdateType.ToString() & ".zip")
+            ' SharedUpdateFolder\Lockdown\..\Lockdown_<id>.zip, so CreateFromDirectory does not pack
+            ' the zip into itself. Each request gets its own zip file.
+            zipPath = Path.Combine(updatePath, "..", updateRequest.UpdateType.ToString() & "_" & Guid.NewGuid().ToString("N") & ".zip")
 
-            ' CreateFromDirectory throws if the destination file exists, so the previous zip is
-            ' deleted first.
-            If IO.File.Exists(zipPath) Then IO.File.Delete(zipPath)
-
+            SyncLock zipBuildLock
             ' For Lockdown, the BookingKiosk and BookingMonitor folders that sit beside the update
             ' folder are copied into it, overwriting files, so they end up inside the zip.
             If updateRequest.UpdateType = Update.ProcessTypes.Lockdown Then
@@ -69,15 +68,17 @@ Public Class LockdownProxyService
 
             ' False puts the folder's contents at the archive root, without the folder name.
             ZipFile.CreateFromDirectory(updatePath, zipPath, CompressionLevel.Optimal, False)
+            End SyncLock
 
             fInfo = New IO.FileInfo(zipPath)
             If Not fInfo.Exists Then
                 Throw New FileNotFoundException("File not found", fInfo.Name)
             End If
 
-            ' The stream stays open for WCF to send; RemoteFileInfo.Dispose closes it.
-            fStream = New FileStream(zipPath, FileMode.Open, FileAccess.Read)
-            fileResponse.FileName = fInfo.Name
+            ' The stream stays open for WCF to send; RemoteFileInfo.Dispose closes it, which
+            ' also deletes this request's zip file.
+            fStream = New FileStream(zipPath, FileMode.Open, FileAccess.Read, FileShare.Read, 4096, FileOptions.DeleteOnClose)
+            fileResponse.FileName = updateRequest.UpdateType.ToString() & ".zip"
             fileResponse.Length = fInfo.Length
             fileResponse.FileByteStream = fStream
 
