@@ -371,7 +371,7 @@ Public Class LockdownTransferWrapper
     Private Sub WriteMemoryStream(ByVal mstream As System.IO.MemoryStream)
         Try
             If _DebugFileStreams Then
-                If Not mstream Is Nothing OrElse mstream.Length = 0 Then
+                If Not mstream Is Nothing AndAlso mstream.Length > 0 Then
                     mstream.Position = 0
                     Using reader As New System.IO.StreamReader(mstream, System.Text.Encoding.UTF8, True, 1024, True)
                         Dim trace As New System.Diagnostics.StackTrace()
