@@ -205,9 +205,9 @@ Public Class LogWrapper
     End Sub
 
     Public Sub Info(ByVal message As Object, ByVal exception As System.Exception) Implements log4net.ILog.Info
-        ' Only the exception's message is appended, with no separator. The exception object is not
-        ' passed on, so its stack trace is not logged.
-        Log.Info("User " & CurrentUserName() & ": " & message & exception.Message)
+        ' The exception is not appended to the message. The exception object is passed on, so its
+        ' stack trace is logged.
+        Log.Info("User " & CurrentUserName() & ": " & message, exception)
 
     End Sub
 
