@@ -81,8 +81,8 @@ Public Class MeldarelBalanceConversion
         Entity.Location4 = p.Bed.Trim
         Entity.SocialSecurityID = p.SSN.Trim
         Entity.ResidentIDString = p.InmateID.Trim
-        If IsDate(p.BookinDate) Then Entity.BookInDate = p.BookinDate
-        If IsDate(p.DateofBirth) Then Entity.Birthday = p.DateofBirth
+        If p.BookinDate <> New Date(1800, 1, 1) Then Entity.BookInDate = p.BookinDate
+        If p.DateofBirth <> New Date(1800, 1, 1) Then Entity.Birthday = p.DateofBirth
         TotalAmount = p.Balance
         ' New residents are never opened with a negative balance. A balance of "$-12.50" (-1250
         ' cents) opens at 0, and 1250 is then billed as a sales fee to the over/short site fund.
@@ -96,12 +96,12 @@ Public Class MeldarelBalanceConversion
                 Entity.BillInternal(Nothing, GlobalSettings.SiteFunds.Find(GlobalSettings.UserOptions.OverShortEntityID("")), (TotalAmount * -1), "Imported Negative Balance", Transaction.BillTypeEnum.SalesFees, 0, 0, DateNow(), DateNow(), "", 0, 0, 0, False, 0, False, False, Nothing, 0)
             End If
         Else
-            ' Existing residents are saved, and the full imported amount is then receipted on top
-            ' of the current account balance. A zero balance posts nothing.
+            ' Existing residents are saved, and the difference between the imported amount and the
+            ' current account balance is then receipted. A zero difference posts nothing.
             Entity.DBUpdate(Nothing)
             Dim MissingAmount As Long = TotalAmount - Entity.GetPrimaryAccountBalance
-            If TotalAmount <> 0 Then
-                Entity.CashReceipt(GlobalSettings.Database, Nothing, TotalAmount, Entity.Comment, Transaction.AddTypeEnum.Import, modMisc.DateNow, modMisc.DateNow, "", 0, 0, False, Nothing, "", 0, Nothing, 0)
+            If MissingAmount <> 0 Then
+                Entity.CashReceipt(GlobalSettings.Database, Nothing, MissingAmount, Entity.Comment, Transaction.AddTypeEnum.Import, modMisc.DateNow, modMisc.DateNow, "", 0, 0, False, Nothing, "", 0, Nothing, 0)
             End If
         End If
         ' Inactive rows are still created and funded first, then released with the Purge type.

@@ -316,4 +316,22 @@ Public Class ImportExportTests
         Assert.Equal(0L, CLng(Resident.GetPrimaryAccountBalance))
     End Sub
 
+    <Fact>
+    Public Sub MeldarelConversionRunAgainKeepsTheBalanceAndBirthdayOfTheResident()
+        Dim FileName As String = Path.Combine(_Folder, "meldarel.csv")
+        Dim Head As String = "LocationID,InmateID,LastName,FirstName,MiddleName,Balance,Location,Active,SpecialHandling,LOP,Notes,DateBooked,DateModified,Birthday,ReleaseDate,SSN,Gender,Race"
+        File.WriteAllLines(FileName, {Head, "1,M100,MOORE,MIA,,$12.50,A-1-2-3,True,False,False,,1/5/2026 8:00,1/5/2026 8:00,2/3/1980,,123-45-6789,F,W"})
+        Dim First As New MeldarelBalanceConversion With {.FileName = FileName}
+        First.Import()
+        ' The same balance again, in a file that leaves the birthday out.
+        File.WriteAllLines(FileName, {Head, "1,M100,MOORE,MIA,,$12.50,A-1-2-3,True,False,False,,1/5/2026 8:00,1/5/2026 8:00,,,123-45-6789,F,W"})
+        Dim Again As New MeldarelBalanceConversion With {.FileName = FileName}
+        Again.Import()
+
+        Dim Residents As New FinancialEntityList
+        Residents.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, "M100")
+        Assert.Equal(1250L, CLng(Residents(0).GetPrimaryAccountBalance))
+        Assert.Equal(#2/3/1980#, Residents(0).Birthday)
+    End Sub
+
 End Class
