@@ -67,6 +67,12 @@ Public Class MeldarelOutstandingChecksConversion
             Dim j As ImportLine = _Checks.Item(a)
             Dim BankAccount As FinancialEntity = Globals.GlobalSettings.SiteFunds.Find(FinancialEntityList.FindEnum.ByName, j.Account)
 
+            ' A non-draft item whose check number is not numeric is logged and skipped before
+            ' anything posts.
+            If Not j.CheckNumber.ToUpper.StartsWith("DRAFT") AndAlso Not IsNumeric(j.CheckNumber) Then
+                EventLogEntry(Me.GetType, "Meldarel check conversion skipped check """ & j.CheckNumber & """ to " & j.Payee & ": the check number is not numeric.", EventLogType.Error)
+                Continue For
+            End If
             ' Each item is first receipted into the bank fund and then paid out by the same
             ' amount.
             BankAccount.CashReceipt(Globals.GlobalSettings.Database, Nothing, j.Amount, j.Memo, Transaction.AddTypeEnum.Import, j.DatePosted, j.DatePosted, "", 0, 0, True, Nothing, "", 0, Nothing, 0)
