@@ -251,7 +251,7 @@ Public Class MelviVioChargeIO
                 Dim newBond As New Bond
                 newBond.Arrest_Type = Charge.ChargeClass.Trim
                 ' The amount is kept as the file's trimmed text, and BondCompare compares it
-                ' as text.
+                ' as a number.
                 newBond.BondAmount = BondAmount.Trim
                 newBond.BondType = BondType.Trim
                 newBond.Court = Charge.CourtHouse.Trim
@@ -377,8 +377,8 @@ Public Class MelviVioChargeIO
                         'Build the bond object from the current data.
                         NewBond = New Bond()
                         NewBond.Arrest_Type = TDL(0).ArrestNumber
-                        ' WriteAmount is in cents, so 50000 becomes "500". A file amount only
-                        ' matches when its text is the same, so "500.00" would not match.
+                        ' WriteAmount is in cents, so 50000 becomes "500". A file amount
+                        ' matches when its value is the same, so "500.00" also matches.
                         NewBond.BondAmount = CType(TD.WriteAmount / 100, Decimal).ToString
                         NewBond.Court = TDL(0).Courtroom
                         NewBond.CourtDateTime = TDL(0).CourtDateTime
@@ -507,11 +507,11 @@ Public Class MelviVioChargeIO
     Private Function BondCompare(ByVal GalnoVikBond As Bond, ByVal HashBond As Bond) As Boolean
         Dim Match As Boolean = False
 
-        ' Offense_Code and BondType are not compared. All fields are compared as strings, so
-        ' formatting differences count as a mismatch, which cancels the old bond and creates a
-        ' new one.
+        ' Offense_Code and BondType are not compared. The amount is compared as a number and
+        ' the other fields as strings, so their formatting differences count as a mismatch,
+        ' which cancels the old bond and creates a new one.
         If GalnoVikBond.Arrest_Type = HashBond.Arrest_Type AndAlso _
-           GalnoVikBond.BondAmount = HashBond.BondAmount AndAlso _
+           CType(GalnoVikBond.BondAmount, Decimal) = CType(HashBond.BondAmount, Decimal) AndAlso _
            GalnoVikBond.Court = HashBond.Court AndAlso _
            GalnoVikBond.CourtDateTime = HashBond.CourtDateTime AndAlso _
            GalnoVikBond.Offense_Description = HashBond.Offense_Description AndAlso _
@@ -546,8 +546,8 @@ Public Class MelviVioChargeIO
         End Sub
     End Class
     ''' <summary>
-    ''' All fields are strings, including amount and court date, because matching is done by
-    ''' string equality.
+    ''' All fields are strings, including amount and court date. Matching is done by string
+    ''' equality, except the amount, which is compared as a number.
     ''' </summary>
     Private Class Bond
         Public ResidentID, _
