@@ -99,9 +99,9 @@ Public Class MiriVelLANDAVELInterface
                 Else
                     Resident.Gender = "M"
                 End If
-                ' Dates that failed to parse arrive as 1/1/1900 and are still stored.
-                If IsDate(Details.DateofBirth) Then Resident.Birthday = Details.DateofBirth
-                If IsDate(Details.BookInDate) Then Resident.BookInDate = Details.BookInDate
+                ' Dates that failed to parse arrive as 1/1/1900 and are not stored.
+                If Details.DateofBirth <> New DateTime(1900, 1, 1) Then Resident.Birthday = Details.DateofBirth
+                If Details.BookInDate <> New DateTime(1900, 1, 1) Then Resident.BookInDate = Details.BookInDate
                 Resident.Location1 = Details.Location1.Trim
                 Resident.SocialSecurityID = Details.SSN
             Catch ex As Exception
@@ -305,6 +305,7 @@ Public Class MiriVelLANDAVELInterface
         If Resident Is Nothing OrElse Resident.IsNew OrElse Resident.IsActive = False Then
             result = False 'create the resident
         ElseIf String.Compare(Resident.BookingID, LineData.BookingNumber, True) = 0 AndAlso String.Compare(Resident.PhoneOrderID, LineData.PhoneOrderID, True) = 0 AndAlso
+            String.Compare(Resident.ResidentIDString, LineData.SONumber.Trim, True) = 0 AndAlso _
             String.Compare(Resident.FirstName, LineData.FirstName, True) = 0 AndAlso _
             String.Compare(Resident.MiddleName, LineData.MiddleName, True) = 0 AndAlso _
             String.Compare(Resident.LastName, LineData.LastName, True) = 0 AndAlso _

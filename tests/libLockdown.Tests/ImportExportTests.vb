@@ -334,4 +334,24 @@ Public Class ImportExportTests
         Assert.Equal(#2/3/1980#, Residents(0).Birthday)
     End Sub
 
+    ''' <summary>
+    ''' The roster's next run gives the resident of booking B1 a new SO number: he stays open.
+    ''' </summary>
+    <Fact>
+    Public Sub MiriVelRosterKeepsOpenAResidentWhoseSONumberChanged()
+        Globals.GlobalSettings.UserOptions.SolnotraLANDAVELCloseAccountsEnabled = True
+        Dim FileName As String = Path.Combine(_Folder, "roster.csv")
+        Dim Line As Func(Of String, String, String) = Function(Booking, SO) Booking & "," & SO & ",ANN,,LANE,W,F,02/03/1980,01/05/2026,C1,,123456789,1 MAIN ST,TOWN,KS,66000,01/05/2026"
+        File.WriteAllLines(FileName, {Line("B1", "S1"), Line("B2", "S2"), Line("B3", "S3")})
+        Dim First As New MiriVelLANDAVELInterface With {.FileName = FileName}
+        First.Import()
+        File.WriteAllLines(FileName, {Line("B1", "S1X"), Line("B2", "S2"), Line("B3", "S3")})
+        Dim Again As New MiriVelLANDAVELInterface With {.FileName = FileName}
+        Again.Import()
+
+        Dim Residents As New FinancialEntityList
+        Residents.DBFind(True, FinancialEntityList.DBFindEnum.BookingID, "B1")
+        Assert.True(Residents(0).IsActive)
+    End Sub
+
 End Class
