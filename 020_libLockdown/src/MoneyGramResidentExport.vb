@@ -24,13 +24,12 @@ Public Class MoneyGramResidentExport
 
         For Each Resident In ResidentList
 
-            ' Commas inside values are not escaped, so a name containing one adds columns to that
-            ' row.
+            ' Commas are removed from names so that each row keeps its five columns.
             ResidentFile.Append(modMisc.StripSemiColon(Resident.ResidentIDString.Trim))
             ResidentFile.Append(",")
-            ResidentFile.Append(modMisc.StripSemiColon(Resident.LastName.Trim))
+            ResidentFile.Append(modMisc.StripSemiColon(Resident.LastName.Replace(",", "").Trim))
             ResidentFile.Append(",")
-            ResidentFile.Append(modMisc.StripSemiColon(Resident.FirstName.Trim))
+            ResidentFile.Append(modMisc.StripSemiColon(Resident.FirstName.Replace(",", "").Trim))
             ResidentFile.Append(",")
             ResidentFile.Append(modMisc.StripSemiColon(Resident.Birthday))
             ResidentFile.Append(",")

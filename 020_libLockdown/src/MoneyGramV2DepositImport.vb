@@ -235,9 +235,9 @@ Public Class MoneyGramV2DepositImport
             If resident.IsActive OrElse GlobalSettings.UserOptions.MoneyGramV2AllowClosedAccounts("") Then
                 lines.Append(resident.ResidentWristbandID)
                 lines.Append(",")
-                lines.Append(resident.LastName)
+                lines.Append(resident.LastName.Replace(",", ""))
                 lines.Append(",")
-                lines.Append(resident.FirstName)
+                lines.Append(resident.FirstName.Replace(",", ""))
                 lines.Append(",")
                 lines.Append(resident.Birthday.ToString("M/d/yyyy"))
                 lines.Append(",")
