@@ -201,7 +201,7 @@ Public Class MoneyGramV2DepositImport
                 Dim ExportDir = New System.IO.DirectoryInfo(Path.Combine(GlobalSettings.UserOptions.MoneyGramDepositV2Path(""), "DepositFailures"))
                 If Not ExportDir.Exists Then ExportDir.Create()
 
-                FailureExport.FileName = ExportDir.FullName & "\MoneyGramV2FailedDepositExport" & DateNow.ToString("MMddyyyyhhmmss") & ".csv"
+                FailureExport.FileName = ExportDir.FullName & "\MoneyGramV2FailedDepositExport" & DateNow.ToString("MMddyyyyHHmmss") & ".csv"
                 FailureExport.FileContents = _FailedLines.ToString
 
                 FailureExport.ExportFile(Nothing)
@@ -255,9 +255,9 @@ Public Class MoneyGramV2DepositImport
 
             If Not ExportDir.Exists Then ExportDir.Create()
 
-            Dim filename As String = "Residents" & DateNow.ToString("yyyyMMddhhmmss") & ".csv"
+            Dim filename As String = "Residents" & DateNow.ToString("yyyyMMddHHmmss") & ".csv"
             exporter.FileName = Path.Combine(ExportDir.FullName, filename)
-            exporter.FileContents = lines.ToString.TrimEnd(Chr(13))
+            exporter.FileContents = lines.ToString.TrimEnd(Chr(13), Chr(10))
 
             exporter.ExportFile(Nothing)
 
