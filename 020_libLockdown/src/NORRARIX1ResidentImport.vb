@@ -127,10 +127,10 @@ Public Class NORRARIX1ResidentImport
                 End If
 
                 ' Birthday is only written while PhonePassword is 0.
-                If IsDate(ImportLine.DOB) AndAlso CurrentResident.PhonePassword = 0 Then
+                If ImportLine.DOB <> Date.MinValue AndAlso CurrentResident.PhonePassword = 0 Then
                     CurrentResident.Birthday = ImportLine.DOB
                 End If
-                If IsDate(ImportLine.BookDate) Then
+                If ImportLine.BookDate <> Date.MinValue Then
                     CurrentResident.BookInDate = ImportLine.BookDate
                 End If
 
