@@ -82,8 +82,8 @@ Public Class NORRARIXNoPaddingResidentImport
                     fe.EthnicCode = pl.EthnicGroup
                     If pl.HeldFor.Trim.Length > 0 Then fe.HeldForAgency = pl.HeldFor
                     ' The birthday is only written while PhonePassword is zero.
-                    If IsDate(pl.DOB) AndAlso fe.PhonePassword = 0 Then fe.Birthday = pl.DOB
-                    If IsDate(pl.BookDate) Then
+                    If pl.DOB <> DateTime.MinValue AndAlso fe.PhonePassword = 0 Then fe.Birthday = pl.DOB
+                    If pl.BookDate <> DateTime.MinValue Then
                         fe.BookInDate = pl.BookDate
                     End If
                     ' New residents are opened and inactive ones reopened, with the admit kit
