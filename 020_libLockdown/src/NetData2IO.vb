@@ -66,12 +66,12 @@ Public Class NetData2IO
 		End If
 		If names.Length > 1 Then
 			Dim tempname As String = String.Empty
-			' When the third token is JR, SR, II, III, IV or V, the second token is not kept
-			' as a middle name, and the step below replaces Suffix with the third token.
+			' When the third token is JR, SR, II, III, IV or V, the second token is still kept
+			' as the middle name, and the step below sets Suffix to the third token.
 			If names.Length > 2 Then tempname = names(2).ToUpper.Trim(New Char() {" "c, ","})
 			If tempname = "JR" Or tempname = "SR" Or tempname = "II" Or tempname = "III" Or
 				 tempname = "IV" Or tempname = "V" Then
-				Suffix = names(1)
+				MiddleName = names(1)
 			Else
 				MiddleName = names(1)
 			End If
@@ -87,7 +87,7 @@ Public Class NetData2IO
 		ParseNetDataImportLine.MiddleName = MiddleName
 		ParseNetDataImportLine.Suffix = Suffix
 		ParseNetDataImportLine.Location = Line.Substring(NetdataImportFormat.Location_Start, NetdataImportFormat.Location_Length).Trim
-		ParseNetDataImportLine.Location2 = Line.Substring(NetdataImportFormat.Location2_Start, 3).Trim
+		ParseNetDataImportLine.Location2 = Line.Substring(NetdataImportFormat.Location2_Start, NetdataImportFormat.Location2_Length).Trim
 	End Function
 
 	Private Structure ImportLine
