@@ -45,7 +45,7 @@ Public Class NewWorld2ResidentIO
 			Resident.Location3 = importLine.Bed.Trim
 			Resident.EntityGroup = FinancialEntity.EntityGroupEnum.Resident
 
-			If IsDate(importLine.DOB) Then Resident.Birthday = importLine.DOB
+			If importLine.DOB <> Date.MinValue Then Resident.Birthday = importLine.DOB
 
 			If Resident.IsNew Then
 				Resident.OpenEntity(GlobalSettings.Database, 0, Transaction.AddTypeEnum.Import, "", GlobalSettings.UserOptions.AdmitKitEnabled, Date.Now, Date.Now, "", 0, 0, GlobalSettings.UserOptions.SecondAdmitKitEnabled)
