@@ -105,7 +105,7 @@ Public Class NewWorldResidentIO
                 Person.Location3 = I.Cell.Trim
                 Person.Location4 = I.Bed.Trim
                 Person.EntityGroup = FinancialEntity.EntityGroupEnum.Resident
-                If (IsDate(I.DOB)) Then
+                If (I.DOB <> Date.MinValue) Then
                     Person.Birthday = I.DOB
                 End If
                 ' New accounts are opened as imports stamped with the current time. Existing
