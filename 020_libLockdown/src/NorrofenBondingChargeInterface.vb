@@ -198,6 +198,8 @@ Public Class NorrofenBondingChargeInterface
         Try
             ParseXMLLine()
         Catch ex As Exception
+            EventLogEntry(Me.GetType, "Norrofen Bond Import failed to read the feed: " & ex.ToString, EventLogType.Error)
+            Exit Function
         End Try
 
         ' With fewer residents than the configured minimum, no charges are exported and no bonds
