@@ -7,10 +7,12 @@ Public Class ODISServiceWrapper
 
     Public Sub New(ByVal ws As libLockdown.ServiceReference1.ODISWebServicesSoapClient, ByVal endpoint As String)
         _WS = ws
+        If Not String.IsNullOrEmpty(endpoint) Then _WS.Endpoint.Address = New System.ServiceModel.EndpointAddress(endpoint)
     End Sub
 
     Public Function GetCurrentInmate(ByVal username As String, ByVal password As String, ByVal moduleName As String) As ODISGetInmateResult() Implements IODIS.GetCurrentInmate
         Dim returnData As New DataTable()
+        Try
         _WS.ODISCredentials(username, password, moduleName)
         returnData = _WS.GetCurrentInmate()
         Dim results As New List(Of ODISGetInmateResult)
@@ -20,8 +22,14 @@ Public Class ODISServiceWrapper
                 results.Add(res)
             Next
         End If
-        _WS.Close()
         Return results.ToArray
+        Finally
+            If _WS.State = System.ServiceModel.CommunicationState.Faulted Then
+                _WS.Abort()
+            Else
+                _WS.Close()
+            End If
+        End Try
     End Function
 
 End Class
