@@ -91,12 +91,13 @@ Public Class CSGDebitServiceMock
         ' function returns Nothing.
         Select Case Me.ExpectedDebitTimeResult
             Case modMisc.DebitTimeResultEnum.Success
+                Dim RefundedAmount = UnitTest.DebitTimeUnitTest.RefundInmate(ResidentID)
                 Return New CSGDebitTimeProxy.CSGRefundDebittimeAPIResponse() With {
                     .status = "Success",
                     .message = "Order 10 processed successfully!",
-                    .amount_refunded = UnitTest.DebitTimeUnitTest.RefundInmate(ResidentID),
+                    .amount_refunded = RefundedAmount,
                     .fee_amount = 0D,
-                    .total_amount = UnitTest.DebitTimeUnitTest.RefundInmate(ResidentID)
+                    .total_amount = RefundedAmount
                 }
             Case modMisc.DebitTimeResultEnum.Failed
                 Throw New Exception("Test Exception Thrown by Expected Debit Time Response setting")
