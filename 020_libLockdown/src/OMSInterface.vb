@@ -76,8 +76,8 @@ Public Class OMSInterface
         Try
             For Each Resident As FinancialEntity In _ActiveResidents
                 ' Any active resident whose EntityID was not recorded during the booking loop is
-                ' closed. A booking whose SynchronizeAccount returned False is not recorded, so
-                ' its active resident is closed here too.
+                ' closed. A booking whose SynchronizeAccount returned False is still recorded, so
+                ' its active resident stays open.
                 If Not _ImportedResidents.Contains(Resident.EntityID) Then
                     CloseResident(Resident)
                 End If
@@ -183,11 +183,10 @@ Public Class OMSInterface
             For Each Booking As Booking In BookingList
                 ' Resident comes back as a new unsaved entity when the PCP is unknown locally.
                 LoadResidentData(Booking.PCP, Resident)
-                If SynchronizeAccount(Resident, Booking) Then
-                    _ImportedResidents.Add(Resident.EntityID)
-                Else
+                If Not SynchronizeAccount(Resident, Booking) Then
                     SychronizeAllAccounts = False
                 End If
+                _ImportedResidents.Add(Resident.EntityID)
             Next
 
 
@@ -225,7 +224,7 @@ Public Class OMSInterface
                 BookingList = ResultsList.Select(Function(F) F.Booking).ToList
                 For Each Booking As Booking In BookingList
                     LoadResidentData(Booking.PCP, Resident)
-                    SychronizeAllAccounts = SynchronizeAccount(Resident, Booking)
+                    If Not SynchronizeAccount(Resident, Booking) Then SychronizeAllAccounts = False
                     _ImportedResidents.Add(Resident.EntityID)
                 Next
 
@@ -536,7 +535,7 @@ Public Class OMSInterface
     ''' </summary>
     Public Function GetKioskTransactions(Resident As FinancialEntity) As String
         Dim Lookup = _BookingWS.lookUpInmateByPCP(Resident.ResidentIDString, _jailLocation)
-        Dim Booking = Lookup.BookingResults(0).Booking
+        Dim Booking = Lookup?.BookingResults?.FirstOrDefault()?.Booking
 
         Dim Response = _AccountingWS.getAccountHistoryByPCP(Resident.ResidentIDString, _jailLocation)
 
@@ -571,6 +570,7 @@ Public Class OMSInterface
 
             JSON += PodTrans.ToJsonString
         Next
+        If JSON = String.Empty Then JSON = "["
         JSON += "]"
         Return JSON
     End Function
@@ -598,7 +598,7 @@ Public Class OMSInterface
 
             jsonBuilder.Append("CommentOrig:")
             jsonBuilder.Append("""")
-            jsonBuilder.Append(CommentOrig.Replace(vbCrLf, "\n").Replace("\", "\\").Replace(vbTab, "\t").Replace("""", "\""").Replace("/", "\/"))
+            jsonBuilder.Append(If(CommentOrig, String.Empty).Replace("\", "\\").Replace(vbCrLf, "\n").Replace(vbLf, "\n").Replace(vbCr, "\r").Replace(vbTab, "\t").Replace("""", "\""").Replace("/", "\/"))
             jsonBuilder.Append("""")
             jsonBuilder.Append(",")
             jsonBuilder.Append("WriteAmount:")
