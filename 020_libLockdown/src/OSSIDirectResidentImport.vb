@@ -238,6 +238,7 @@ Public Class OSSIDirectResidentImport
     NewResident.FirstName = LineData.FirstName
     NewResident.MiddleName = LineData.MiddleName
     NewResident.LastName = LineData.LastName
+    NewResident.SurName = LineData.Suffix
     NewResident.Birthday = LineData.Birthday
     NewResident.HeldForAgency = LineData.Agency
     NewResident.Location1 = LineData.Facility
@@ -373,6 +374,7 @@ Public Class OSSIDirectResidentImport
             Next
             Resident.ReleaseResidentOrig(FinancialEntity.ResidentReleaseType.Unbond, "", "", 0, 0, False, 0, 0, False, Now, Now, "", 0, 0, Nothing, 0, 0, Nothing, 0, 0, "", "", False, "", "", "", "", "", "", "", "", "", "", "", Globals.GlobalSettings.UserOptions.AutoPaymentRefundEnabled, False, False)
           Catch ex As Exception
+            EventLogEntry(Me.GetType(), "Can't release resident:" & Resident.ResidentIDString & ":" & ex.Message, EventLogType.Error)
           End Try
         End If
       End If
