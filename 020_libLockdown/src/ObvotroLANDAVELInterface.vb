@@ -50,8 +50,8 @@ Public Class ObvotroLANDAVELInterface
             End If
         End If
 
-        ' On True, fields are copied and the account is opened, reopened or saved. On False, the
-        ' line is only counted.
+        ' On True, fields are copied, the account is opened, reopened or saved, and it is counted.
+        ' On False, the account is left as it is.
         If FE.CompareInformationFields(objLine.InmateID,
                                         Nothing,
                                         objLine.FirstName, objLine.MiddleName, objLine.LastName,
@@ -77,7 +77,6 @@ Public Class ObvotroLANDAVELInterface
             Else
                 FE.DBUpdate(Nothing)
             End If
-        Else
             _UpdatedOrClosed += 1
         End If
 
@@ -92,10 +91,10 @@ Public Class ObvotroLANDAVELInterface
 
     Protected Overrides Function AfterImport() As String
         Try
-            ' Errors here are swallowed so the log entry and ImportComplete still happen.
+            ' Errors here are logged and not rethrown so the log entry and ImportComplete still happen.
             Call Me.CloseInactive()
         Catch ex As Exception
-
+            EventLogEntry(Me.GetType, "Obvotro Interface automatic release failed: " & ex.ToString, EventLogType.Error)
         End Try
 
 
