@@ -195,13 +195,13 @@ Public Class NewWorldResidentIO
             .Cell = LH((CyrelorResidentFormat.Cell)).Trim(Chr(34))
             .Bed = LH((CyrelorResidentFormat.Bed)).Trim(Chr(34))
             Q = LH((CyrelorResidentFormat.DOB)).Trim(Chr(34))
-            ' DOB arrives as yyyyMMdd. For example, "19850314" becomes "03/14/1985" before
-            ' conversion to Date. Any other length leaves DOB at the default Date.
+            ' DOB arrives as yyyyMMdd. For example, "19850314" becomes 14 March 1985. Any other
+            ' length leaves DOB at the default Date.
             If Q.Length = 8 Then
                 y = Q.Substring(0, 4)
                 z = Q.Substring(4, 2)
                 YY = Q.Substring(6, 2)
-                .DOB = z & "/" & YY & "/" & y
+                .DOB = New Date(CInt(y), CInt(z), CInt(YY))
             End If
             .Gender = LH((CyrelorResidentFormat.Gender)).Trim(Chr(34))
             .EthnicGroup = LH((CyrelorResidentFormat.EthnicGroup)).Trim(Chr(34))

@@ -105,13 +105,13 @@ Public Class OdysseyCommissaryInterface
         result.Location = LineParts(WiseImportFormat.Location).Trim
 
         Dim dateString As String = LineParts(WiseImportFormat.DOB).Trim
-        ' Only an 8-character yyyyMMdd value sets DOB, so "19850307" becomes "03/07/1985". Any
+        ' Only an 8-character yyyyMMdd value sets DOB, so "19850307" becomes 7 March 1985. Any
         ' other length leaves DOB at the default Date.
         If dateString.Length = 8 Then
             Dim year As String = dateString.Substring(0, 4)
             Dim month As String = dateString.Substring(4, 2)
             Dim day As String = dateString.Substring(6, 2)
-            result.DOB = CDate(month & "/" & day & "/" & year)
+            result.DOB = New Date(CInt(year), CInt(month), CInt(day))
         End If
 
         result.Gender = LineParts(WiseImportFormat.Gender).Trim
@@ -165,7 +165,7 @@ Public Class OdysseyCommissaryInterface
         ' details are all found. Otherwise the result is "".
         If Invoices.Count > 0 And InvoiceEntities.Count > 0 And InvoiceDetails.Count > 0 Then
             GenInvoice = Invoices(0)
-            APIMessage &= "<Transaction ReferenceNumber=""" & GenInvoice.Reference & """ Source=""LockDown"" TransactionType=""AddInmateAccountDeduction"">" & vbCrLf
+            APIMessage = "<Transaction ReferenceNumber=""" & GenInvoice.Reference & """ Source=""LockDown"" TransactionType=""AddInmateAccountDeduction"">" & vbCrLf
             For Each Resident In InvoiceEntities
                 ' The shared detail list is narrowed to this resident's lines before AddExportLine
                 ' iterates it.
