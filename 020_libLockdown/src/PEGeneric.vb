@@ -71,7 +71,7 @@ Public Class PEGeneric
                     Directory.CreateDirectory(Path.Combine(filePath.DirectoryName, "Archive"))
                 End If
 
-                fileInfo.MoveTo(Path.Combine(fileInfo.DirectoryName, "Archive\" & filepath.Name & Date.Now.ToString("MMddyyyyhhmmss")))
+                filePath.MoveTo(Path.Combine(filePath.DirectoryName, "Archive\" & filepath.Name & Date.Now.ToString("MMddyyyyhhmmss")))
             End If
         Else
             If filepath.Exists Then
