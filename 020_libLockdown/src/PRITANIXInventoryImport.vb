@@ -79,7 +79,7 @@ Public Class PRITANIXInventoryImport
         Dim sFields() As String = Line.Split(","c)
 
         ' Lines with 10 or more fields are product lines, all others stock lines. Product
-        ' parsing reads index 10, so a product line needs 11 fields.
+        ' parsing reads index 10 only when that field is present.
         If sFields.Length > 9 Then
 
             Dim il As ProductImportLine = ParseProductImportLine(sFields, LineNumber)
@@ -434,7 +434,7 @@ Public Class PRITANIXInventoryImport
             .RestrictionClasses = sFields(Product.RestrictionClass)
             .PurchasePeriod = sFields(Product.PurchasePeriod)
 
-            If sFields(Product.PeriodQty).Trim.Length > 0 Then
+            If sFields.Length > Product.PeriodQty AndAlso sFields(Product.PeriodQty).Trim.Length > 0 Then
 
                 .PeriodQty = CInt(sFields(Product.PeriodQty))
 
