@@ -54,9 +54,8 @@ Public Class PRITANIXPhoneCardImport
 #End Region
 
     Public Overridable Sub Validate()
-        ' An unset FileName is Nothing, so Trim throws NullReferenceException before the
-        ' ArgumentException is reached.
-        If _FileName.Trim.Length < 1 Then
+        ' An unset FileName is Nothing and is rejected the same as an empty one.
+        If _FileName Is Nothing OrElse _FileName.Trim.Length < 1 Then
             Throw New ArgumentException("Filename for import not specified.")
         End If
     End Sub
@@ -87,8 +86,8 @@ Public Class PRITANIXPhoneCardImport
 
         'Try to open the file:
         Try
-            ' If the file cannot be opened or read, the error is dropped and no rows are
-            ' imported. AfterImport below still runs and moves the file.
+            ' If the file cannot be opened or read, the connection is closed and the error
+            ' is rethrown, so AfterImport below does not run or move the file.
             cnODBC.Open()
             daODBC.Fill(dsODBC, "Sheet1")
             okay_to_proceed = True
@@ -98,6 +97,7 @@ Public Class PRITANIXPhoneCardImport
             Catch ex2 As Exception
 
             End Try
+            Throw
 
         End Try
 
@@ -130,6 +130,8 @@ Public Class PRITANIXPhoneCardImport
 
             Catch ex As Exception
                 db.RollbackTransaction()
+                daODBC.Dispose()
+                cnODBC.Close()
                 Throw ex.GetBaseException
             End Try
 
