@@ -105,6 +105,7 @@ Public Class ParagonIO
                 If ParseLine.InternalBookingID.Length > 0 Then .BookingID = ParseLine.InternalBookingID.Trim
                 If IsDate(ParseLine.DateofBirth) Then .Birthday = CDate(ParseLine.DateofBirth)
                 If .PhonePassword = 0 AndAlso IsDate(ParseLine.DateofBirth) Then .PhonePassword = String.Concat(.Birthday.Month.ToString.PadLeft(2, "0"c), .Birthday.ToString("yy")).ToString
+                _ReleaseResident = False
                 If ParseLine.Location1.Trim.ToUpper = "RELEASED" Then
                     .IsActive = False
 
@@ -177,10 +178,8 @@ Public Class ParagonIO
 
         If _InmatesToRelease.Count > 0 Then
 
-            _ActiveInmates.DBFind(True, FinancialEntityList.DBFindEnum.BookingID, _InmatesToRelease.Item(0))
-
             For Each entity In _ActiveInmates
-                If Not _InmatesToRelease.Contains(entity.ResidentIDString) Then
+                If _InmatesToRelease.Contains(entity.ResidentIDString) Then
                     entity.ReleaseResidentOrig(FinancialEntity.ResidentReleaseType.Other, "", "Automatic Interface Release", 0, False, 0, False,
                                                modMisc.DateNow, modMisc.DateNow, "", 0, 0,
                                                Nothing, Globals.GlobalSettings.UserOptions.AutoPaymentRefundEnabled)

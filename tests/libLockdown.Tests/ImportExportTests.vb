@@ -354,4 +354,30 @@ Public Class ImportExportTests
         Assert.True(Residents(0).IsActive)
     End Sub
 
+    <Fact>
+    Public Sub ParagonRosterReleasesEveryResidentMarkedReleased()
+        Dim Released As New List(Of FinancialEntity)
+        For Each ID As String In {"P100", "P200"}
+            Dim Resident As FinancialEntity = New FinancialEntityList().NewEntity
+            Resident.EntityGroup = FinancialEntity.EntityGroupEnum.Resident
+            Resident.ResidentIDString = ID
+            Resident.LastName = "PARR"
+            Resident.FirstName = ID
+            Resident.OpenEntity(Globals.GlobalSettings.Database, 1500, Transaction.AddTypeEnum.Cash, "")
+            Released.Add(Resident)
+        Next
+
+        Dim FileName As String = Path.Combine(_Folder, "paragon.txt")
+        File.WriteAllLines(FileName, {"P100,PARR,P100,,RELEASED,A,1,,19800101,M,1", "P200,PARR,P200,,RELEASED,A,2,,19800101,M,1"})
+        Dim Import As New ParagonIO With {.FileName = FileName}
+        Import.Import()
+
+        ' Each resident marked released gets a release transaction.
+        For Each Resident As FinancialEntity In Released
+            Dim Trans As New TransactionList
+            Trans.DBFind(True, TransactionList.DBFindEnum.ByEntityID_ALL, Resident.EntityID)
+            Assert.Contains(Transaction.TransactionType.ResidentRelease, Trans.Cast(Of Transaction).Select(Function(t) t.Type))
+        Next
+    End Sub
+
 End Class
