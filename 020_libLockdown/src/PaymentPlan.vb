@@ -251,10 +251,10 @@ Public Class PaymentPlan
         End If
         If _row.InmateContactID = 0 Then Throw New ArgumentException("InmateContactID must be specified.")
         If _row.InitialDebtAmount < 1 Then Throw New ArgumentException("InitialDebtAmount must be specified.")
-        ' A new row that is already confirmed may not change its payment amount or due day away
+        ' A saved row that is already confirmed may not change its payment amount or due day away
         ' from an earlier value above zero. For example, amount 50 set to 60 is rejected, but 0
         ' set to 60 is allowed. Such a change needs a new plan instead.
-        If IsNew AndAlso _row.IsConfirmed Then
+        If Not IsNew AndAlso _row.IsConfirmed Then
             If (_row.PaymentAmount <> _OriginalAmount AndAlso _OriginalAmount > 0) OrElse
               (_row.DayDue <> _OriginalDueDate AndAlso _OriginalDueDate > 0) Then
                 Throw New ArgumentException("Payment plan already confirmed, you must create a new plan.")
