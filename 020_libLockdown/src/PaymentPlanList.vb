@@ -147,7 +147,7 @@ Public Class PaymentPlanList
                 db.AddSelectParameter("PaymentPlans.EntityID", Value1, SearchParameter.ParamTestEnum.InList, SearchParameter.OrderCriteriaEnum.None)
                 ' Value2 = 0 means no start date was given. Plans are then limited to those posted
                 ' on or after the resident entity's own DateClosed.
-                If Value2 = 0 Then
+                If Not TypeOf Value2 Is Date AndAlso Value2 = 0 Then
                     db.AddSelectParameter("DatePosted >= Entities.DateClosed", 0, SearchParameter.ParamTestEnum.Passthrough, SearchParameter.OrderCriteriaEnum.None)
                 Else
                     db.AddSelectParameter("DatePosted", Value2, SearchParameter.ParamTestEnum.GreaterThanOrEqual, SearchParameter.OrderCriteriaEnum.None)
