@@ -539,7 +539,11 @@ Public Class PayrollDetailList
 	Overrides Sub Add(value As PayrollDetail)
 		' The type must be exactly PayrollDetail. A subclass instance is rejected.
 		If value.GetType Is GetType(PayrollDetail) Then
-			_table.AddPayrollDetailsRow(value.DataRow)
+			If value.DataRow.Table Is _table Then
+				_table.AddPayrollDetailsRow(value.DataRow)
+			Else
+				_table.ImportRow(value.DataRow)
+			End If
 		Else
 			Throw New Exception("Bad data type")
 		End If
@@ -562,9 +566,10 @@ Public Class PayrollDetailList
 		For Each r In _table.Rows
 			If r.PayrollDetailID = value.PayrollDetailID Then
 				_table.Rows.Remove(r)
-				Exit For
+				Return True
 			End If
 		Next
+		Return False
 	End Function
 
 #End Region 'Public Methods
