@@ -55,10 +55,13 @@ Public Class PendingCashLoadList
             _XmlFile = New System.IO.FileStream(FileName, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Write)
 
 
-            dsImport.ReadXml(_XmlFile, XmlReadMode.IgnoreSchema)
-            ' The file is closed before the database lookups so it is not held open during the
-            ' loop.
-            _XmlFile.Close()
+            Try
+                dsImport.ReadXml(_XmlFile, XmlReadMode.IgnoreSchema)
+            Finally
+                ' The file is closed before the database lookups so it is not held open during the
+                ' loop.
+                _XmlFile.Close()
+            End Try
 
 
             For Each dr As clDatabase.dsPendingCashLoads.PendingCashLoadsRow In dsImport.PendingCashLoads.Rows
@@ -94,6 +97,7 @@ Public Class PendingCashLoadList
             Next
 
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 #End Region
@@ -105,9 +109,12 @@ Public Class PendingCashLoadList
     Public Function ExportChangesInXML(ByVal FileName As String)
 
         _XmlFile = New System.IO.FileStream(FileName, IO.FileMode.Create, IO.FileAccess.Write, IO.FileShare.Read)
-        _ds.WriteXml(_XmlFile, XmlWriteMode.IgnoreSchema)
-        _XmlFile.Flush()
-        _XmlFile.Close()
+        Try
+            _ds.WriteXml(_XmlFile, XmlWriteMode.IgnoreSchema)
+            _XmlFile.Flush()
+        Finally
+            _XmlFile.Close()
+        End Try
 
     End Function
 
@@ -539,6 +546,7 @@ Public Class PendingCashLoadList
                 ' Deleted. Exit For follows at once, so the changed Rows collection is not
                 ' enumerated any further.
                 _table.Rows.Remove(row)
+                Remove = True
                 Exit For
             End If
         Next
