@@ -175,7 +175,7 @@ Public Class PendingExportDetailList
     End Function
     Public Function DBFind(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, ByVal Value As Object)
         Dim sdb As clDatabase.Database = Globals.GlobalSettings.Database
-        Dim sda As IDbDataAdapter = Globals.GlobalSettings.Database.TableAdapters.PendingExports.DataAdapter
+        Dim sda As IDbDataAdapter = Globals.GlobalSettings.Database.TableAdapters.PendingExportDetails.DataAdapter
 
         If ClearRecords Then
             Me.Clear()
@@ -290,9 +290,10 @@ Public Class PendingExportDetailList
                 ' DataRowCollection.Remove detaches the row instead of marking it deleted, so
                 ' a later adapter save issues no delete for it.
                 _table.Rows.Remove(Row)
-                Exit For
+                Return True
             End If
         Next
+        Return False
     End Function
 
     Public Overrides Function GetEnumerator() As System.Collections.Generic.IEnumerator(Of PendingExportDetail)
