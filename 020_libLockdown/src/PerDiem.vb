@@ -196,6 +196,8 @@ Public Class PerDiem
                             Throw New PerDiemOverlapException
                         End If
 
+                    Else
+                        Throw New PerDiemOverlapException
                     End If
 
                 End If
