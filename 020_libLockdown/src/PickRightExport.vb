@@ -61,8 +61,8 @@ Public Class PickRightExport
         Header.Append(Invoice.InvoiceID.ToString.PadRight(16))
         'control ID
         Header.Append("".PadRight(16))
-        ' This field is padded with null characters, not spaces, and is not cut to 25.
-        Header.Append(entity.Name.PadRight(25, ControlChars.NullChar))
+        ' This field is padded with spaces and cut to 25.
+        Header.Append(entity.Name.PadRight(25).Substring(0, 25))
         Header.Append(StopNumber.ToString.PadRight(5))
         If Resident IsNot Nothing Then
             Header.Append((Resident.Location1 & " " & Resident.Location2 & " " & Resident.Location3 & " " & Resident.Location4).Trim.PadRight(75).Substring(0, 75))
@@ -148,7 +148,7 @@ Public Class PickRightExport
                     prL.DBFind(True, ProductList.DBFindEnum.ByProductID, RCDetail.ProductID)
                 End If
                 For Each pr As Product In prL
-                    upcl.DBFind(ProductUPCList.DBFindEnum.ByProductID, RCDetail.ProductID)
+                    upcl.DBFind(ProductUPCList.DBFindEnum.ByProductID, pr.ProductID)
                     ipl.DBFind(True, InventoryProductList.DBFindEnum.ByProductID, pr.ProductID)
                     ' Each new filter replaces the last, so vpl holds only this product's active
                     ' vendor rows.
