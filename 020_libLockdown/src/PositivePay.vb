@@ -154,7 +154,7 @@ Public Class PositivePayEnterprise
                 End If
                 _FileContents.Append(tempPayableTo.Substring(0, 60))
             Else
-                _FileContents.Append(tempPayableTo.PadLeft(60, " "))
+                _FileContents.Append(tempPayableTo.PadRight(60, " "))
             End If
 
             If _Check.Type = Transaction.TransactionType.CheckVoid Then
