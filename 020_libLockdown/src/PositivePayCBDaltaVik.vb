@@ -21,8 +21,9 @@ Public Class PositivePayCBDaltaVik
 	Private isService As Boolean
 
 	Public Function Export(isService As Boolean)
-		FileName = System.IO.Path.Combine(GlobalSettings.UserOptions.PositivePayExportFolder, "AR16i476." & Date.Now.ToString("MMddyyyyHHmmss") & ".csv")
-		SharedDocumentFileName = System.IO.Path.Combine("[PositivePayExportFolder]", "AR16i476." & Date.Now.ToString("MMddyyyyHHmmss") & ".csv")
+		Dim TimeStamp As String = Date.Now.ToString("MMddyyyyHHmmss")
+		FileName = System.IO.Path.Combine(GlobalSettings.UserOptions.PositivePayExportFolder, "AR16i476." & TimeStamp & ".csv")
+		SharedDocumentFileName = System.IO.Path.Combine("[PositivePayExportFolder]", "AR16i476." & TimeStamp & ".csv")
 		Me.isService = isService
 		Try
 			' All exported flags are set in one database transaction, so any failure leaves no
