@@ -143,7 +143,7 @@ Public Class PositivePayEnterprise
             End If
 
 
-            _FileContents.Append(_Check.DatePosted.ToString("MM/dd/yyyy"))
+            _FileContents.Append(_Check.DatePosted.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture))
 
             If tempPayableTo.Length > 60 Then
                 If Not isService Then
@@ -292,7 +292,7 @@ Public Class PositivePayNationalExchange
                 _FileContents.Append(amount.ToString("#,##0.00").PadLeft(16, " "))
                 _FileContents.Append("-   ")
                 _FileContents.Append(" ")
-                _FileContents.Append(_Check.DateWritten.ToString("MM/dd/yy"))
+                _FileContents.Append(_Check.DateWritten.ToString("MM/dd/yy", System.Globalization.CultureInfo.InvariantCulture))
                 _FileContents.Append("                                                     ")
                 _FileContents.Append(vbCrLf)
 
@@ -405,7 +405,7 @@ Public Class PositivePayWELSALIXHarrisBank
             Else
                 _FileContents.Append(tempCheckNumber.ToString.PadLeft(10, "0") & ",")
             End If
-            _FileContents.Append(_Check.DatePosted.ToString("MM/dd/yyyy") & ",")
+            _FileContents.Append(_Check.DatePosted.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & ",")
 
             _FileContents.Append(MoneyFormatShort(_Check.WriteAmount) & ",")
             _FileContents.Append(GlobalSettings.UserOptions.WELSALIXBankID("").ToString.PadLeft(3, "0") & ",")

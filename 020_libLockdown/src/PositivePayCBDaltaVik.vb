@@ -74,7 +74,7 @@ Public Class PositivePayCBDaltaVik
 			If CheckNumber.ToString.Length > 9 Then Throw New Exception("Check Number " & CheckNumber & " exceeds maximum number (999999999).")
 			_FileContents.Append(CheckNumber)
 			_FileContents.Append(",")
-			_FileContents.Append(_Check.DatePosted.ToString("MM/dd/yyyy"))
+			_FileContents.Append(_Check.DatePosted.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture))
 			_FileContents.Append(",")
 
 			' Cents become dollars, e.g. 123456 gives "1234.56" and 10000 gives "100".

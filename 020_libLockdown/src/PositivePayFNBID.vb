@@ -72,9 +72,9 @@ Public Class PositivePayFNBID
             End If
             ' The void's own amount, not the original's.
             Me._FileContents.Append(Me._Check.WriteAmount.ToString.PadLeft(10, "0"c))
-            ' In a custom format "/" is the current culture's date separator, so the output
-            ' follows the machine's culture.
-            Me._FileContents.Append(Me._Check.DateWritten.ToString("MM/dd/yyyy"))
+            ' Formatted with the invariant culture, so "/" is always a slash whatever the
+            ' machine's culture.
+            Me._FileContents.Append(Me._Check.DateWritten.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture))
             ' Right-aligned: "AB CO" gets ten leading spaces; longer names keep their first 15
             ' characters.
             Me._FileContents.Append(sPayee.PadLeft(15).Substring(0, 15))
