@@ -62,9 +62,10 @@ Public Class PositivePayFNBPA
         Else
             CheckNumber = Me._Check.CheckNumber
         End If
-        ' Keyed by number alone, for the life of this instance.
-        If Not Me._ExportedChecks.Contains(CheckNumber) Then
-            Me._ExportedChecks.Add(CheckNumber)
+        ' Keyed by bank account and number, for the life of this instance.
+        Dim CheckKey As String = Me._Check.BankAccountID.ToString & "|" & CheckNumber.ToString
+        If Not Me._ExportedChecks.Contains(CheckKey) Then
+            Me._ExportedChecks.Add(CheckKey)
             ' Zero-padded but not cut; over 10 digits widens the record.
             Me._FileContents.Append(Globals.GlobalSettings.BankAccountsAll.Find(BankAccountList.FindEnum.ByID, Me._Check.BankAccountID).AccountNumber.ToString.PadLeft(10, "0"c))
             Dim sPayee As String
