@@ -53,7 +53,8 @@ Public Class PositivePayFirstCitizens
     End Function
 
     Protected Overrides Function ProcessImportLine(ByVal line As String, ByVal linenumber As Integer) As String
-        Me._FileContents.Append(line & vbCrLf)
+        If Me._FileContents.Length > 0 Then Me._FileContents.Append(vbCrLf)
+        Me._FileContents.Append(line)
     End Function
     ''' <summary>
     ''' When fields fit, a record is 80 characters: flag 1, filler 2, account 12, number 10, amount
