@@ -158,7 +158,7 @@ Public Class PositivePayFormatter
             _VoidedCount += 1
             _VoidedAmount += check.WriteAmount
         Else
-            _IssuedCount += 2
+            _IssuedCount += 1
             _IssuedAmount += check.WriteAmount
         End If
         _TotalAmount += check.WriteAmount
@@ -224,6 +224,7 @@ Public Class PositivePayFormatter
                         Case sDateNow : dataStr = _DateNow
                         Case sBankAccountName : dataStr = _BankAccountName
                         Case sRoutingNumber : dataStr = _RoutingNumber
+                        Case sAccountNumber : dataStr = Globals.GlobalSettings.BankAccounts.Find(BankAccountList.FindEnum.ByID, Globals.GlobalSettings.CashDrawer.BankAccountID).AccountNumber.ToString
 
                         'footer fields
                         Case sChecksCount : dataStr = _ChecksCount
@@ -232,6 +233,7 @@ Public Class PositivePayFormatter
                         Case sIssuedCount : dataStr = _IssuedCount
                         Case sVoidedAmount : dataStr = _VoidedAmount
                         Case sIssuedAmount : dataStr = _IssuedAmount
+                        Case Else : dataStr = String.Empty
                     End Select
                     Me.FormatDataField(node, dataStr)
                 End If
