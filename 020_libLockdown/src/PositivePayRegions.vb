@@ -12,6 +12,7 @@ Public Class PositivePayRegions
     Private _Entities As New FinancialEntityList
     Private _Entity As FinancialEntity
     Private _ExportedChecks As New System.Collections.ArrayList
+    Private _PendingChecks As New System.Collections.ArrayList
 
     Property Checks() As TransactionList
         Get
@@ -38,6 +39,11 @@ Public Class PositivePayRegions
         Dim Empty As System.IO.Stream = Nothing
         Me.ExportFile(Empty)
 
+        For Each pending As Transaction In _PendingChecks
+            pending.Detail.IsExported = True
+            pending.Detail.DBUpdate()
+        Next
+
     End Function
 
     Private Sub ExportCheckLine()
@@ -56,7 +62,7 @@ Public Class PositivePayRegions
             PayableTo = _Check.PayableTo
         End If
 
-        ' Duplicates by cheque number get no line but are still marked exported below.
+        ' Duplicates by cheque number get no line but are still marked exported once the file is written.
         If _ExportedChecks.Contains(CheckNumber) = False Then
             _ExportedChecks.Add(CheckNumber)
             If _Check.IsVoided = True OrElse _Check.Type = Transaction.TransactionType.CheckVoid Then
@@ -69,12 +75,14 @@ Public Class PositivePayRegions
             _FileContents.Append("" & _Check.WriteAmount.ToString.PadLeft(10, "0") & ",")
             ' This layout uses the posted date, not the date written.
             _FileContents.Append("" & _Check.DatePosted.ToString("MMddyyyy") & ",")
+            If PayableTo IsNot Nothing AndAlso PayableTo.IndexOfAny(New Char() {","c, """"c, ControlChars.Cr, ControlChars.Lf}) >= 0 Then
+                PayableTo = """" & PayableTo.Replace("""", """""") & """"
+            End If
             _FileContents.Append(PayableTo)
             _FileContents.Append(vbNewLine)
         End If
 
-        _Check.Detail.IsExported = True
-        _Check.Detail.DBUpdate()
+        _PendingChecks.Add(_Check)
 
     End Sub
 

@@ -30,7 +30,9 @@ Public Class PositivePaySAND
         _Details.Append(MoneyFormatShort(Check.WriteAmount) & ",")  ' Amount
         _Details.Append(Check.DateWritten.ToString("yyyyMMdd") & ",")   ' Date Written
         _Details.Append(IssueVoid & ",")                            ' Issue/Void
-        _Details.Append(Check.PayableTo & ",")                      ' Payable To
+        Dim PayableTo As String = Check.PayableTo
+        If PayableTo IsNot Nothing AndAlso PayableTo.IndexOfAny(New Char() {","c, """"c, ControlChars.Cr, ControlChars.Lf}) >= 0 Then PayableTo = """" & PayableTo.Replace("""", """""") & """"
+        _Details.Append(PayableTo & ",")                            ' Payable To
         _Details.Append(vbNewLine)
 
     End Sub
