@@ -26,7 +26,7 @@ Public Class PositivePaySAND
 
     Private Sub ExportDetailLine(ByVal Check As Transaction, ByVal CheckNumber As String, ByVal IssueVoid As String)
 
-        _Details.Append(Check.CheckNumber & ",")                     ' Check Number
+        _Details.Append(CheckNumber & ",")                     ' Check Number
         _Details.Append(MoneyFormatShort(Check.WriteAmount) & ",")  ' Amount
         _Details.Append(Check.DateWritten.ToString("yyyyMMdd") & ",")   ' Date Written
         _Details.Append(IssueVoid & ",")                            ' Issue/Void

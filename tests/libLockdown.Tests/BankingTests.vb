@@ -27,6 +27,18 @@ Public Class BankingTests
     End Sub
 
     <Fact>
+    Public Sub ASANDPositivePayFileVoidsACheckUnderTheNumberOfThatCheck()
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("PPV" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 5000)
+        Dim Checks As New TransactionList
+        Checks.DBFind(True, TransactionList.DBFindEnum.TransactionByID, Resident.CheckDisbursement(Globals.GlobalSettings.Database, Nothing, "JOHN SMITH", 3001, 2000, "", False, True, Now, Now, "", 0, 0, OpenSite.Bank.BankAccountID, False))
+        Checks.DBFind(False, TransactionList.DBFindEnum.TransactionByID, Checks.Item(0).Void(Nothing, "Lost in the mail"))
+
+        Dim PositivePay As New PositivePaySAND With {.Checks = Checks}
+        PositivePay.Export()
+        Assert.Equal({"3001,I", "3001,V"}, File.ReadAllLines(PositivePay.FileName).Select(Function(l) l.Split(","c)(0) & "," & l.Split(","c)(3)).OrderBy(Function(l) l))
+    End Sub
+
+    <Fact>
     Public Sub ACheckOverTheBalanceOrUnderAWrittenNumberIsRefusedAndMovesNothing()
         Dim Resident As FinancialEntity = OpenSite.OpenEntity("NSF" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 1000)
         Resident.CheckDisbursement(Globals.GlobalSettings.Database, Nothing, "JOHN SMITH", 2001, 400, "", False, True, Now, Now, "", 0, 0, OpenSite.Bank.BankAccountID, False)
