@@ -95,7 +95,7 @@ Public Class PositivePayServisFirst
                 modMisc.LogToLog4Net("Check Number: " & checkNumber & " into issue/reissue", EventLogType.Debug, New LogWrapper(Me.GetType))
                 _FileContents.Append("" & _Check.CheckNumber.ToString & ",")                            ' Check Number.
                 Dim payableTo = _Check.PayableTo
-                _FileContents.Append("""" & payableTo & """,") 'Check Payee
+                _FileContents.Append("""" & Strings.Replace(payableTo, """", """""") & """,") 'Check Payee
                 _FileContents.Append("" & _Check.DateWritten.ToString("MMddyyyy") & ",")             'Issue Date
                 _FileContents.Append("" & modMisc.MoneyFormatShort(_Check.WriteAmount) & ",")                     'Issue Amount
                 ' The entity must exist. Otherwise Item(0) throws and the whole export rolls back
@@ -104,11 +104,11 @@ Public Class PositivePayServisFirst
                 _Entity = _Entities.Item(0)
                 'payee name
                 If _Entity.FirstName.Length > 0 Then
-                    _FileContents.Append("""" & _Entity.FirstName & " ")
-                    If _Entity.MiddleName.Length > 0 Then _FileContents.Append(_Entity.MiddleName & " ")
-                    If _Entity.LastName.Length > 0 Then _FileContents.Append(_Entity.LastName & """,") Else _FileContents.Append(""",")
+                    _FileContents.Append("""" & Strings.Replace(_Entity.FirstName, """", """""") & " ")
+                    If _Entity.MiddleName.Length > 0 Then _FileContents.Append(Strings.Replace(_Entity.MiddleName, """", """""") & " ")
+                    If _Entity.LastName.Length > 0 Then _FileContents.Append(Strings.Replace(_Entity.LastName, """", """""") & """,") Else _FileContents.Append(""",")
                 Else
-                    _FileContents.Append("""" & _Entity.Name & """,")
+                    _FileContents.Append("""" & Strings.Replace(_Entity.Name, """", """""") & """,")
                 End If
 
                 ' CR becomes a space and LF is dropped, so CRLF turns into one space and each
