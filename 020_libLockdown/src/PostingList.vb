@@ -225,6 +225,7 @@ Public Class PostingList
             End If
         Next
         If bFound Then _table.Rows.Remove(drRow)
+        Return bFound
     End Function
 
     ''' <summary>
