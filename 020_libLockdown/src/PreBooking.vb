@@ -218,6 +218,8 @@ Public Class PreBooking
                     Throw New Exception("Pre-Booking Fund Not Found")
                 End If
 
+            Else
+                GlobalSettings.Database.CommitTransaction()
             End If
         Catch ex As Exception
             GlobalSettings.Database.RollbackTransaction()
