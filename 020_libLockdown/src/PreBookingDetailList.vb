@@ -126,9 +126,10 @@ Public Class PreBookingDetailList
                 ' The row is detached, not marked Deleted. The loop must exit straight away
                 ' because changing Rows during For Each would throw, so only the first match goes.
                 _table.Rows.Remove(CType(drv, DataRow))
-                Exit For
+                Return True
             End If
         Next
+        Return False
     End Function
 
     Public Overrides Function GetEnumerator() As System.Collections.Generic.IEnumerator(Of PreBookingDetail)
