@@ -181,9 +181,10 @@ Public Class PreBookingList
                 ' straight away because changing the collection during For Each would throw. Only
                 ' the first match is removed.
                 _table.Rows.Remove(CType(drv, DataRow))
-                Exit For
+                Return True
             End If
         Next
+        Return False
     End Function
 
     Public Overrides Function GetEnumerator() As System.Collections.Generic.IEnumerator(Of PreBooking)
