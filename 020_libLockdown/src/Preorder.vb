@@ -163,7 +163,11 @@ Public Class Preorder
 
 	Public ReadOnly Property ProductShortDescription() As String
 		Get
-			Return Product.ShortDescription
+			Dim p As Product = Product
+			If p Is Nothing Then
+				Return ""
+			End If
+			Return p.ShortDescription
 		End Get
 	End Property
 
@@ -326,6 +330,7 @@ Public Class Preorder
 				End If
 			End If
 			Dim AvailableBalance As Int64
+			Dim BalanceSwapped As Boolean = False
 
 			' An indigent-priced product bought by an indigent resident skips the spending limit
 			' loop and the balance source call below.
@@ -342,6 +347,7 @@ Public Class Preorder
 							' trims the line while custCharges is above zero.
 							Try
 								custTotalBalance = Resident.GetTotalBalance
+								BalanceSwapped = True
 								AvailableBalance = Resident.GetSpendingLimit(Resident.GetCommissaryBalanceSources(CommissaryBalanceSource.Types.SELROLORProperty, 1), CommissaryEntityID)
 								' indigentIndicator is passed to GetTotals: 1 for a product in the
 								' restriction limit list, 2 for other products, and 0 when the
@@ -400,7 +406,7 @@ Public Class Preorder
 				Try
 					If Globals.GlobalSettings.UserOptions.SELROLORInterfaceEnabled Then
 
-						If resLimit IsNot Nothing AndAlso resLimit.ProductID = InvProduct.ProductID Then
+						If BalanceSwapped AndAlso resLimit IsNot Nothing AndAlso resLimit.ProductID = InvProduct.ProductID Then
 							Resident.GetCommissaryBalanceSources(CommissaryBalanceSource.Types.SELROLORProperty, 0)
 
 						End If
