@@ -92,7 +92,7 @@ Public Class PrinebexIO
         ' Splits on spaces and commas. For example, "SMITH JOHN A JR" gives last SMITH, first
         ' JOHN, middle A and suffix JR. A suffix in the third piece goes to SurName, and a fourth
         ' piece always overrides SurName.
-        SplitName = Temp.Split(New Char() {CChar(" "), CChar(",")})
+        SplitName = Temp.Split(New Char() {CChar(" "), CChar(",")}, StringSplitOptions.RemoveEmptyEntries)
         If SplitName.Length > 0 Then
             rNLast = SplitName(0)
         End If
@@ -115,8 +115,8 @@ Public Class PrinebexIO
                                                        MelledexImportLengths.ExportDate_Length + MelledexImportLengths.ExportTime_Length)
 
         Try
-            ' "hh" accepts only hours 01-12. Any text that fails to parse falls back to Now.
-            ExportDate = Date.ParseExact(tempString, "yyMMddhhmm", DateTimeFormatInfo.InvariantInfo)
+            ' "HH" accepts hours 00-23. Any text that fails to parse falls back to Now.
+            ExportDate = Date.ParseExact(tempString, "yyMMddHHmm", DateTimeFormatInfo.InvariantInfo)
         Catch ex As Exception
             ExportDate = Now
         End Try
@@ -236,8 +236,8 @@ Public Class PrinebexIO
                     For Each e In entities
                         InvoiceDetail.ActivateFilter("OrderEntityID = " & CStr(e.EntityID), _
                             vbNullString, DataViewRowState.CurrentRows)
-                        If _ExportHash.Contains(CStr(e.EntityID) & Invoice.Reference) Then
-                            exportobject = CType(_ExportHash(CStr(e.EntityID) & Invoice.Reference), ExportObject)
+                        If _ExportHash.Contains(CStr(e.EntityID) & "|" & Invoice.Reference) Then
+                            exportobject = CType(_ExportHash(CStr(e.EntityID) & "|" & Invoice.Reference), ExportObject)
                         Else
                             exportobject = New ExportObject()
                             exportobject.EntityID = e.EntityID
@@ -269,8 +269,8 @@ Public Class PrinebexIO
                             Throw New System.Exception("Error exporting resident balances.  Invoice Detail not found")
                         End If
 
-                        If Not _ExportHash.Contains(CStr(exportobject.EntityID) & Invoice.Reference) Then
-                            _ExportHash.Add(CStr(exportobject.EntityID) & Invoice.Reference, exportobject)
+                        If Not _ExportHash.Contains(CStr(exportobject.EntityID) & "|" & Invoice.Reference) Then
+                            _ExportHash.Add(CStr(exportobject.EntityID) & "|" & Invoice.Reference, exportobject)
                             _ExportList.Add(exportobject)
                         End If
 
@@ -299,8 +299,8 @@ Public Class PrinebexIO
     Private Sub AddExportLine(ByVal invoice As Invoice, ByVal ExportResident As ExportObject)
 
         _FileContents.Append(ExportResident.BookingID.PadLeft(7, CChar("0")))
-        ' "s" yields one or two digits, so the text is 11 or 12 characters long and is cut to 11.
-        _FileContents.Append(ExportResident.DateOrdered.ToString("yyMMddhhmms").Substring(0, 11))
+        ' "HH" gives 24-hour time and "ss" two digits, so the 12-character text is cut to 11.
+        _FileContents.Append(ExportResident.DateOrdered.ToString("yyMMddHHmmss").Substring(0, 11))
         _FileContents.Append("   ")
         ' 535 cents becomes "5.35", then "05.35". PadLeft never truncates, so 100.00 or more
         ' lengthens the line.

@@ -98,7 +98,7 @@ Public Class SelridexIO
             ' field. An unparsable value falls back to the current time.
             ImportDateString = Line.Substring(7, 10)
             Try
-                ImportDate = DateTime.ParseExact(ImportDateString, "yyMMddhhmm", System.Globalization.DateTimeFormatInfo.InvariantInfo)
+                ImportDate = DateTime.ParseExact(ImportDateString, "yyMMddHHmm", System.Globalization.DateTimeFormatInfo.InvariantInfo)
             Catch ex As Exception
                 ImportDate = Now()
             End Try
@@ -202,8 +202,8 @@ Public Class SelridexIO
                         InvoiceDetails.ActivateFilter("OrderEntityID = " & Entity.EntityID, "", DataViewRowState.CurrentRows)
 
                         ' Invoices sharing a Reference add to the same resident record.
-                        If _ExportHash.Contains(Entity.EntityID & Invoice.Reference) Then
-                            ResidentExport = CType(_ExportHash(Entity.EntityID & Invoice.Reference), TFFileIOBase.ExportObject)
+                        If _ExportHash.Contains(Entity.EntityID & "|" & Invoice.Reference) Then
+                            ResidentExport = CType(_ExportHash(Entity.EntityID & "|" & Invoice.Reference), TFFileIOBase.ExportObject)
                         Else
                             ResidentExport = New TFFileIOBase.ExportObject
                             ResidentExport.EntityID = Entity.EntityID
@@ -235,8 +235,8 @@ Public Class SelridexIO
                             Throw New Exception("Error exporting resident balances.  Invoice Detail not found")
                         End If
 
-                        If Not _ExportHash.Contains(ResidentExport.EntityID & Invoice.Reference) Then
-                            _ExportHash.Add(ResidentExport.EntityID & Invoice.Reference, ResidentExport)
+                        If Not _ExportHash.Contains(ResidentExport.EntityID & "|" & Invoice.Reference) Then
+                            _ExportHash.Add(ResidentExport.EntityID & "|" & Invoice.Reference, ResidentExport)
                             _ExportList.Add(ResidentExport)
                         End If
                     Next
@@ -258,9 +258,9 @@ Public Class SelridexIO
         Dim BalanceDate As Date
 
         _FileContents.Append(ExportResident.BookingID.PadLeft(CInt(MelledexExportLengths.ID_Length), CChar("0")))
-        ' The single "s" gives one or two second digits, so the result is cut to 11 characters to
+        ' "HH" gives 24-hour time and "ss" two digits, so the 12-character text is cut to 11 to
         ' keep the field width fixed.
-        _FileContents.Append(ExportResident.DateOrdered.ToString("yyMMddhhmms").Substring(0, 11))
+        _FileContents.Append(ExportResident.DateOrdered.ToString("yyMMddHHmmss").Substring(0, 11))
         _FileContents.Append("   ")
         ' The cents total is written as dollars, so 250 becomes "02.50". PadLeft never truncates
         ' longer values.
