@@ -334,6 +334,7 @@ Public Class ProductGroupList
                 ' Exit For is needed because removing from Rows while the For Each is still
                 ' walking it would break the loop; only the first matching row is removed.
                 _table.Rows.Remove(row)
+                b = True
                 Exit For
             End If
         Next
