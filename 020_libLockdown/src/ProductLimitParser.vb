@@ -64,7 +64,7 @@ Public Class ProductLimitParser
                     ' unset. Existing 5 and import 3 give 3. Existing 0 and import 4 give 4.
                     ' Existing 2 and import 6 copy 2 back into ImportInfo, so an entry added below
                     ' carries 2.
-                    If pl.QtySingle > ImportInfo.QtySingle AndAlso ImportInfo.QtySingle <> -1 Then
+                    If pl.QtySingle > ImportInfo.QtySingle AndAlso ImportInfo.QtySingle > 0 Then
                         pl.QtySingle = CLng(ImportInfo.QtySingle)
                     ElseIf pl.QtySingle <= 0 AndAlso ImportInfo.QtySingle > -1 Then
                         pl.QtySingle = ImportInfo.QtySingle
