@@ -74,6 +74,7 @@ Public Class ProductMenuCache
     End Sub
 
     Public Sub UpdateCachedMenuUsing(ByVal productMenu As ProductMenu, ByVal userViewingMenu As FinancialEntity, ForceRefresh As Boolean)
+        SyncLock _MenuLock
         Dim grpGuid As Guid = Guid.Empty
 
         ' Figure out which grouping guid to use
@@ -86,11 +87,10 @@ Public Class ProductMenuCache
             grpGuid = _SingleMenuGroupingGuid
         End If
 
-        _FullMenuGUID = grpGuid
-
-        ' Rebuilds the full menu when none is held or it is older than 15 minutes. For example,
-        ' one cached at 10:00 is rebuilt on the first call after 10:15.
-        If _FullMenuCache Is Nothing OrElse _FullMenuCacheDate.AddMinutes(_FullMenuCacheIntervalMinutes) < Date.Now Then
+        ' Rebuilds the full menu when none is held, it belongs to another grouping guid, or it is
+        ' older than 15 minutes. For example, one cached at 10:00 is rebuilt on the first call after 10:15.
+        If _FullMenuCache Is Nothing OrElse _FullMenuGUID <> grpGuid OrElse _FullMenuCacheDate.AddMinutes(_FullMenuCacheIntervalMinutes) < Date.Now Then
+            _FullMenuGUID = grpGuid
             productMenu.GenerateMenuFor(userViewingMenu)
             ' A copy is stored because productMenu is regenerated with restrictions just below.
             CacheFullMenu(productMenu.Copy)
@@ -101,6 +101,7 @@ Public Class ProductMenuCache
             productMenu.GenerateMenuFor(userViewingMenu, True)
             CacheRestrictedItems(userViewingMenu, productMenu.Copy)
         End If
+        End SyncLock
     End Sub
 
     ''' <summary>
@@ -113,7 +114,8 @@ Public Class ProductMenuCache
     End Property
 
     Public Function GetMenuFor(ByVal user As FinancialEntity, ByVal menu As KioskProductMenu) As ProductMenu
-        Dim cachedMenu As ProductMenu = _ProductMenus.Find(user.GUIDRef).Copy
+        SyncLock _MenuLock
+        Dim cachedMenu As ProductMenu = _ProductMenus.Find(user.GUIDRef)?.Copy
 
         If cachedMenu Is Nothing Then
             UpdateCachedMenuUsing(menu, user)
@@ -127,6 +129,7 @@ Public Class ProductMenuCache
         result.SetIndigentSetting(cachedMenu.GetIndigentSetting)
 
         Return result
+        End SyncLock
     End Function
 
     Public Sub CacheFullMenu(ByVal productMenu As ProductMenu)
