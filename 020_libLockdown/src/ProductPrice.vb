@@ -865,8 +865,8 @@ Public Class ProductPrice
                 Dim pl As New ProductList
                 pl.DBFind(True, ProductList.DBFindEnum.ByProductID, ProductID)
 
-                Dim p As Product
-                p = pl(0)
+                Dim p As Product = Nothing
+                If pl.Count > 0 Then p = pl(0)
 
                 If p IsNot Nothing Then
                     p.SalePrice = ResidentPrice
@@ -881,7 +881,7 @@ Public Class ProductPrice
 
                 Dim ps As Product
                 ps = Globals.GlobalSettings.SiteProducts.Find(ProductList.FindEnum.ByProductID, ProductID)
-                If ps IsNot Nothing Then
+                If ps IsNot Nothing AndAlso p IsNot Nothing Then
                     ' The cached copies take the values from the product as it was just saved, so
                     ' all three agree.
                     ps.SalePrice = p.SalePrice
@@ -892,7 +892,7 @@ Public Class ProductPrice
                 End If
 
                 ps = Globals.GlobalSettings.AllProducts.Find(ProductList.FindEnum.ByProductID, ProductID)
-                If ps IsNot Nothing Then
+                If ps IsNot Nothing AndAlso p IsNot Nothing Then
                     ps.SalePrice = p.SalePrice
                     ps.TaxRate = p.TaxRate
                     ps.VendorPrice = p.VendorPrice
