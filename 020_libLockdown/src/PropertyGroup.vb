@@ -33,9 +33,8 @@ Public Class PropertyGroup
         _row = ds.PropertyGroup.NewPropertyGroupRow
         _Baserow = _row
 
-        ' This overwrites the autoincrement value that NewPropertyGroupRow generated, so every new
-        ' group starts with ID 0.
-        _row.PropertyGroupID = 0
+        ' The autoincrement value that NewPropertyGroupRow generated is kept, so each new group
+        ' gets an ID of its own.
         _row.IsActive = True
         _row.GroupName = ""
         _row.AllowDuplicates = False
@@ -325,7 +324,11 @@ Public Class PropertyGroupList
         'Force the compiler to do type checking
         If value.GetType() Is GetType(PropertyGroup) Then
 
-            _table.AddPropertyGroupRow(value.DataRow)
+            If value.DataRow.RowState = DataRowState.Detached Then
+                _table.AddPropertyGroupRow(value.DataRow)
+            Else
+                _table.ImportRow(value.DataRow)
+            End If
 
         Else
             Throw New Exception("Bad data type")
@@ -341,15 +344,16 @@ Public Class PropertyGroupList
         ' Removal is refused while a filter is active.
         If _bFilterActive = True Then Throw New Exception("Remove attempted with filter active")
         For Each p As clDatabase.dsPropertyGroup.PropertyGroupRow In _table.Rows
-            ' The match is by ID and only the first matching row goes. Groups not yet saved all
-            ' carry ID 0, so the first of them in table order is removed whichever one was passed.
+            ' The match is by ID and only the first matching row goes. Groups not yet saved carry
+            ' the generated IDs of the table they were created in.
             If p.PropertyGroupID = value.PropertyGroupID Then
                 ' Rows.Remove detaches the row instead of marking it Deleted. The loop must stop
                 ' right after, since the Rows collection has just changed.
                 _table.Rows.Remove(p)
-                Exit For
+                Return True
             End If
         Next
+        Return False
     End Function
 
     Public Overrides Function GetEnumerator() As IEnumerator(Of PropertyGroup)
