@@ -332,6 +332,7 @@ Public Class PropertyKitItemList
                 ' update does not delete it in the database. Exit For is needed because the
                 ' collection being looped over has just changed.
                 _table.Rows.Remove(rowSite)
+                Remove = True
                 Exit For
             End If
 
