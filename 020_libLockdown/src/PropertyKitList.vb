@@ -244,10 +244,10 @@ Public Class PropertyKitList
 
             If rowSite.PropertyKitID = CType(value, PropertyKit).PropertyKitID Then
                 ' Rows.Remove drops the row rather than marking it Deleted, so no delete reaches
-                ' the database through an adapter. Exit For stops the loop over the changed
+                ' the database through an adapter. Return True leaves the loop over the changed
                 ' collection.
                 _table.Rows.Remove(rowSite)
-                Exit For
+                Return True
             End If
 
         Next
