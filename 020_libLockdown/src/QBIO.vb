@@ -32,7 +32,9 @@ Public Class QBIO
         End If
 
         SessionManager.OpenConnection("", "rmtQBServer")
+        Try
         SessionManager.BeginSession(System.IO.Path.Combine(GlobalSettings.UserOptions.QuickBooksDataFolder(""), "Example Company File.QBW"), QBFC2_1Lib.ENOpenMode.omDontCare)
+        Try
 
         Request = SessionManager.CreateMsgSetRequest(1, 0)
         Query = Request.AppendVendorQueryRq()
@@ -122,7 +124,12 @@ Public Class QBIO
             RaiseEvent ResidentsNotFound(ResidentsNotFoundList)
         End If
 
-        SessionManager.CloseConnection()
+        Finally
+            SessionManager.EndSession()
+        End Try
+        Finally
+            SessionManager.CloseConnection()
+        End Try
 
     End Sub
 
@@ -151,7 +158,9 @@ Public Class QBIO
         Dim _Invoice As Invoice
 
         SessionManager.OpenConnection("", "rmtQBServer")
+        Try
         SessionManager.BeginSession(System.IO.Path.Combine(GlobalSettings.UserOptions.QuickBooksDataFolder(""), "Example Company File.QBW"), QBFC2_1Lib.ENOpenMode.omDontCare)
+        Try
 
         _InvoiceList.DBFind(InvoiceList.DBFindEnum.ByInvoiceID, InvoiceID)
         _FinancialEntityList.DBFind(True, FinancialEntityList.DBFindEnum.WithOrdersOnInvoice, InvoiceID)
@@ -186,8 +195,8 @@ Public Class QBIO
                     ' The vendor is found by its full name in "Last, First" form, so it must match
                     ' the QuickBooks vendor name.
                     go.VendorRef.FullName.SetValue(_FinancialEntity.LastName + ", " + _FinancialEntity.FirstName)
-                    ' Formatting and parsing back drops the time of day from the transaction date.
-                    go.TxnDate.SetValue(CDate(String.Format("{0:MM/dd/yyyy}", Date.Now)))
+                    ' Using today's date drops the time of day from the transaction date.
+                    go.TxnDate.SetValue(Date.Today)
                     go.Memo.SetValue("sales MAS")
                     Dim ExpenseLineAdd As IExpenseLineAdd
                     ExpenseLineAdd = go.ExpenseLineAddList.Append
@@ -227,7 +236,12 @@ Public Class QBIO
         End If
 
 
-        SessionManager.CloseConnection()
+        Finally
+            SessionManager.EndSession()
+        End Try
+        Finally
+            SessionManager.CloseConnection()
+        End Try
 
         Return ErrorString
 

@@ -12,6 +12,7 @@ End Enum
 Public Interface QBSessionManager
     Sub OpenConnection(ByVal appID As String, ByVal appName As String)
     Sub BeginSession(ByVal qbFile As String, ByVal openMode As ENOpenMode)
+    Sub EndSession()
     Function CreateMsgSetRequest(ByVal qbXMLMajorVersion As Short, ByVal qbXMLMinorVersion As Short) As IMsgSetRequest
     Function DoRequests(ByVal request As IMsgSetRequest) As IMsgSetResponse
     Sub CloseConnection()
@@ -30,6 +31,10 @@ Public Class QBSessionManagerClass
 
     Public Sub BeginSession(ByVal qbFile As String, ByVal openMode As ENOpenMode) Implements QBSessionManager.BeginSession
         _qbFile = qbFile
+    End Sub
+
+    Public Sub EndSession() Implements QBSessionManager.EndSession
+        _qbFile = Nothing
     End Sub
 
     Public Function CreateMsgSetRequest(ByVal qbXMLMajorVersion As Short, ByVal qbXMLMinorVersion As Short) As IMsgSetRequest Implements QBSessionManager.CreateMsgSetRequest
