@@ -133,7 +133,7 @@ Public Class RALSAVIAInterface
         Dim ValueList() As String
         Dim FullName As String
         Dim NameList() As String
-        Dim reName = "([a-zA-Z-_]+), ([a-zA-Z-_]+) ([a-zA-Z-_]+)"
+        Dim reName = "^([a-zA-Z-_]+), ([a-zA-Z-_]+) ([a-zA-Z-_]+)$"
         Dim m As System.Text.RegularExpressions.Match
         Dim FirstNames() As String
         Dim sLastName As String = String.Empty
