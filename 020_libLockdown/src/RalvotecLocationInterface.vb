@@ -154,7 +154,8 @@ Public Class RalvotecLocationInterface
         tdepdtstr3 = Line.Substring(RalvotecLine.ReleaseDate_Start, RalvotecLine.ReleaseDate_Length)
 
         ' An all-zero date is skipped and the field keeps Date's default value, which is then
-        ' written to the account. A blank or malformed date makes ParseExact throw.
+        ' written to the account. A blank release date is also skipped. A blank birth or book-in
+        ' date, or any malformed date, makes ParseExact throw.
         If (tdepdtstr1.Length > 0) AndAlso (tdepdtstr1 <> "00000000") Then
             ParseRalvotecResidentLine.Birthdate = Date.ParseExact(tdepdtstr1, "yyyyMMdd", myprovider)
         End If
@@ -163,7 +164,7 @@ Public Class RalvotecLocationInterface
             ParseRalvotecResidentLine.BookIn = Date.ParseExact(tdepdtstr2, "yyyyMMdd", myprovider)
         End If
 
-        If (tdepdtstr3.Length > 0) AndAlso (tdepdtstr3 <> "00000000") Then
+        If (tdepdtstr3.Trim().Length > 0) AndAlso (tdepdtstr3 <> "00000000") Then
             ParseRalvotecResidentLine.ReleaseDate = Date.ParseExact(tdepdtstr3, "yyyyMMdd", myprovider)
         End If
 
