@@ -131,6 +131,7 @@ Public Class ReconcileList
         For Each r In _table.Rows
             If r.ReconcileID = value.ReconcileID Then
                 _table.Rows.Remove(r)
+                Remove = True
                 Exit For
             End If
         Next
