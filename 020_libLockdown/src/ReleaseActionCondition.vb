@@ -118,7 +118,7 @@ Public Class ReleaseActionCondition
 
     Public ReadOnly Property HasMultiValueFieldIndex() As Boolean
         Get
-            Return _row.MultiValueFieldIndex <> 0
+            Return _row.HasMultiValueFieldIndex
         End Get
     End Property
 
@@ -367,7 +367,12 @@ Public Class ReleaseActionConditionList
 
     Public Overrides Sub Add(ByVal value As ReleaseActionCondition)
         If value.GetType Is GetType(ReleaseActionCondition) Then
-            _table.AddReleaseActionConditionsRow(DirectCast(value.DataRow, clDatabase.dsReleaseActionConditions.ReleaseActionConditionsRow))
+            Dim row1 As clDatabase.dsReleaseActionConditions.ReleaseActionConditionsRow = DirectCast(value.DataRow, clDatabase.dsReleaseActionConditions.ReleaseActionConditionsRow)
+            If row1.RowState = DataRowState.Detached Then
+                _table.AddReleaseActionConditionsRow(row1)
+            ElseIf row1.Table IsNot _table Then
+                _table.ImportRow(row1)
+            End If
         Else
             Throw New ArgumentException("Bad data type")
         End If
@@ -385,8 +390,12 @@ Public Class ReleaseActionConditionList
         ' Select() returns an array, so rows can be removed from the table inside this loop
         ' without disturbing the iteration.
         For Each row1 In _table.Select()
-            If row1.EntityReleaseActionID = value.EntityReleaseActionID Then _table.Rows.Remove(row1)
+            If row1.ReleaseActionConditionID = value.ReleaseActionConditionID Then
+                _table.Rows.Remove(row1)
+                Return True
+            End If
         Next
+        Return False
     End Function
 
 
