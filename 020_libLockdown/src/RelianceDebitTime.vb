@@ -308,6 +308,9 @@ Public Class RelianceDebitTime
             End If
         Catch ex As Exception
             EventLogEntry(Me.GetType, ex.ToString, EventLogType.Error)
+            If Resp Is Nothing Then
+                Resp = New RelianceDebitTimeService.addInmateResult With {.resultOk = False, .resultMessage = ex.Message}
+            End If
         End Try
         Return Resp
     End Function
