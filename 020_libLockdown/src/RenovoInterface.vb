@@ -74,7 +74,7 @@ Public Class RenovoInterface
 
             Resid.EntityGroup = FinancialEntity.EntityGroupEnum.Resident
 
-            If IsDate(fl.DOB) Then
+            If fl.DOB <> DateTime.MinValue Then
                 Resid.Birthday = fl.DOB
             End If
 
