@@ -217,7 +217,7 @@ Public Class ResidentBalanceTypeList
         For Each row1 In _table.Select()
             ' Unsaved rows carry negative IDs from the list's seed, so they can be removed the
             ' same way.
-            If row1.BalanceTypeID = value.BalanceTypeID Then _table.Rows.Remove(row1)
+            If row1.BalanceTypeID = value.BalanceTypeID Then _table.Rows.Remove(row1) : Remove = True
         Next
 
     End Function
