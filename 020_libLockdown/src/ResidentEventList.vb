@@ -318,14 +318,15 @@ Public Class ResidentEventList
             Dim row As clDatabase.dsResidentEvents.ResidentEventsRow
             For Each row In _table.Rows
                 If row.EventID = value.EventID Then
-                    ' Rows.Remove detaches the row rather than marking it Deleted. Exit For is
-                    ' required, because continuing a For Each over a changed Rows collection
-                    ' throws.
+                    ' Rows.Remove detaches the row rather than marking it Deleted. Returning at
+                    ' once is required, because continuing a For Each over a changed Rows
+                    ' collection throws.
                     _table.Rows.Remove(row)
-                    Exit For
+                    Return True
                 End If
             Next
         End If
+        Return False
     End Function
 
     Public Overrides Function GetEnumerator() As IEnumerator(Of ResidentEvent)
