@@ -132,7 +132,7 @@ Public Class ResidentIO
 				Resident.IsActive = False
 			End If
 
-			Dim EntityTrans As Long = Resident.OpenEntity(GlobalSettings.Database, 0, Transaction.AddTypeEnum.Import, "", False, DateNow, DateNow, "", 0, 0, CStr(0), False)
+			Dim EntityTrans As Long = Resident.OpenEntity(GlobalSettings.Database, Info.Balance, Transaction.AddTypeEnum.Import, "", False, DateNow, DateNow, "", 0, 0, CStr(0), False)
 
 		End If
 	End Function

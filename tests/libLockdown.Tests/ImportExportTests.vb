@@ -380,4 +380,18 @@ Public Class ImportExportTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub ResidentImportOpensEachResidentWithTheBalanceOfItsLine()
+        ' A line as the resident export writes it: resident ID, names, locations, birthday, gender, the
+        ' balance in cents and the internal ID.
+        Dim FileName As String = Path.Combine(_Folder, "resident.txt")
+        File.WriteAllLines(FileName, {"R500;ROB;;RIVERS;;A;12;;;01/02/1980;M;4321;900500"})
+        Dim Import As New ResidentIO With {.ImportType = ResidentIO.ImportTypes.UseEntityID, .FileName = FileName}
+        Import.Import()
+
+        Dim Residents As New FinancialEntityList
+        Residents.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, "R500")
+        Assert.Equal(4321L, CLng(Residents(0).GetPrimaryAccountBalance))
+    End Sub
+
 End Class
