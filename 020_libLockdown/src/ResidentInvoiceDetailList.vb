@@ -124,7 +124,7 @@ Inherits TableCollectionBase(Of ResidentInvoiceDetail)
                 rows = _table.Select("ResidentInvoiceDetailID = " & Value.ToString)
 
             Case FindEnum.ByResidentEntryID
-                rows = _table.Select("ResidentEntryID = " & Value.ToString)
+                rows = _table.Select("ResidentEntityID = " & Value.ToString)
 
             Case FindEnum.ByInvoiceID
                 rows = _table.Select("InvoiceID = " & Value.ToString)
@@ -225,11 +225,12 @@ Inherits TableCollectionBase(Of ResidentInvoiceDetail)
                 ' update will therefore send no delete for it. Only the first row with a matching
                 ' ID is removed.
                 _table.Rows.Remove(row)
-                ' The loop exits right after removing, because the rows collection has just
+                ' The function returns right after removing, because the rows collection has just
                 ' changed.
-                Exit For
+                Return True
             End If
         Next
+        Return False
     End Function
 
     Public Class ResidentInvoiceDetailEnumerator
