@@ -61,8 +61,8 @@ Public Class ResidentRenumberImport
 		Dim ImportInfo As New ImportLine
 		Dim ExplodedLine() As String = Line.Split(";")
 
-		ImportInfo.OldResidentID = ExplodedLine(ResidentRenumberFormat.OldResidentID)
-		ImportInfo.NewResidentID = ExplodedLine(ResidentRenumberFormat.NewResidentID)
+		ImportInfo.OldResidentID = ExplodedLine(ResidentRenumberFormat.OldResidentID).Trim
+		ImportInfo.NewResidentID = ExplodedLine(ResidentRenumberFormat.NewResidentID).Trim
 
 		Return ImportInfo
 

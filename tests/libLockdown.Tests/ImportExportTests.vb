@@ -394,4 +394,26 @@ Public Class ImportExportTests
         Assert.Equal(4321L, CLng(Residents(0).GetPrimaryAccountBalance))
     End Sub
 
+    <Fact>
+    Public Sub RenumberLineWithAPaddedNewIDMergesIntoTheResidentHoldingIt()
+        Dim Entities As New FinancialEntityList
+        For Each ID As String In {"R600", "R601"}
+            Dim Resident As FinancialEntity = Entities.NewEntity
+            Resident.EntityGroup = FinancialEntity.EntityGroupEnum.Resident
+            Resident.ResidentIDString = ID
+            Resident.LastName = "RAY"
+            Resident.OpenEntity(Globals.GlobalSettings.Database, If(ID = "R600", 1500, 0), Transaction.AddTypeEnum.Cash, "")
+        Next
+
+        ' Lines are "new;old".
+        Dim FileName As String = Path.Combine(_Folder, "renumber.txt")
+        File.WriteAllLines(FileName, {" R601;R600"})
+        Dim Import As New ResidentRenumberImport With {.FileName = FileName}
+        Import.Import()
+
+        Dim Residents As New FinancialEntityList
+        Residents.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, "R601")
+        Assert.Equal(1500L, CLng(Assert.Single(Residents).GetPrimaryAccountBalance))
+    End Sub
+
 End Class
