@@ -496,6 +496,7 @@ Public Class UCBillResponseExport
     Public Sub Export()
         If _ImportedLines.Count > 0 Then
             BeforeExport()
+            Dim matchedMappings As New List(Of InterfaceMapping)
             For Each line As UCBillResponseExportLine In _ImportedLines
                 ' _ExportedIDs is never cleared. A repeated ID, in this call or a later call
                 ' on the same instance, is logged and left out of the file.
@@ -509,11 +510,10 @@ Public Class UCBillResponseExport
                             line.DateBilled = trans.DatePosted
                             line.AmountBilled = trans.WriteAmount
                             line.Success = "true"
-                            ' Each mapping is marked and saved as soon as it matches, before
-                            ' ExportFile runs. A failure writing the file leaves those
-                            ' mappings already marked.
+                            ' Each mapping is marked as soon as it matches, and saved only
+                            ' after ExportFile runs.
                             mapping.ExportID = 1
-                            mapping.DBUpdate(Nothing)
+                            matchedMappings.Add(mapping)
                         End If
                     End If
                     ' Unmatched lines keep Success "false", and their values are reset. The
@@ -550,6 +550,9 @@ Public Class UCBillResponseExport
                 End If
             Next
             AfterExport()
+            For Each matched As InterfaceMapping In matchedMappings
+                matched.DBUpdate(Nothing)
+            Next
         End If
     End Sub
 
@@ -582,9 +585,9 @@ Public Class MoneyAddExport
     Inherits TFFileFromString
 
     Public Sub BeforeExport()
-        ' The name uses the 12-hour hh with no AM/PM. Two exports in the same second, or at
-        ' the same clock time twelve hours apart on one day, get the same file name.
-        _FileName = IO.Path.Combine(GlobalSettings.UserOptions.ImportFolder(""), "Deposits" & System.DateTime.Now.ToString("MMddyyyyhhmmss") & ".csv")
+        ' The name uses the 24-hour HH. Two exports in the same second get the same file
+        ' name.
+        _FileName = IO.Path.Combine(GlobalSettings.UserOptions.ImportFolder(""), "Deposits" & System.DateTime.Now.ToString("MMddyyyyHHmmss") & ".csv")
     End Sub
 
     Public Sub Export(ByVal Adds As TransactionList)
