@@ -168,9 +168,10 @@ Public Class PendingExportList
                 ' Detaches the row rather than marking it deleted, so a later adapter save
                 ' sends no delete for it.
                 _table.Rows.Remove(Row)
-                Exit For
+                Return True
             End If
         Next
+        Return False
     End Function
 
     Public Overrides Function GetEnumerator() As System.Collections.Generic.IEnumerator(Of PendingExport)
