@@ -470,14 +470,8 @@ Partial Public Class FinancialEntity
                     If SitePosted Then TransactionID = Trans.TransactionID
 
                 Catch ex As Exception
-                    ' An EmptyOrderPostingException still commits whatever was written before it,
-                    ' such as the posting row and the open invoice; every other failure rolls back.
-                    ' Either way the exception is rethrown.
-                    If ex.GetType = GetType(EmptyOrderPostingException) Then
-                        Database.CommitTransaction()
-                    Else
-                        Database.RollbackTransaction()
-                    End If
+                    ' An empty site commits above, so any failure here rolls back and is rethrown.
+                    Database.RollbackTransaction()
                     TransactionID = 0
                     Throw
                 Finally

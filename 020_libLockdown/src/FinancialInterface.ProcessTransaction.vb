@@ -169,8 +169,7 @@ Partial Public Class FinancialInterface
                                 xmlSb.Append("</transaction>" & vbNewLine)
 
                                 Dim encoder As New System.Text.UTF8Encoding()
-                                Dim xmlData As Byte() = New Byte(encoder.GetByteCount(xmlSb.ToString()) - 1) {}
-                                System.Buffer.BlockCopy(encoder.GetBytes(xmlSb.ToString()), 0, xmlData, 0, xmlData.Length)
+                                Dim xmlData As Byte() = encoder.GetBytes(xmlSb.ToString())
 
                                 ' WebClient.UploadData sends the bytes with POST and returns
                                 ' the raw reply body, which is decoded as UTF-8 below.

@@ -65,16 +65,9 @@ Public Class NetData2IO
 			If lastNames.Length > 1 Then FirstName = lastNames(1)
 		End If
 		If names.Length > 1 Then
-			Dim tempname As String = String.Empty
-			' When the third token is JR, SR, II, III, IV or V, the second token is still kept
-			' as the middle name, and the step below sets Suffix to the third token.
-			If names.Length > 2 Then tempname = names(2).ToUpper.Trim(New Char() {" "c, ","})
-			If tempname = "JR" Or tempname = "SR" Or tempname = "II" Or tempname = "III" Or
-				 tempname = "IV" Or tempname = "V" Then
-				MiddleName = names(1)
-			Else
-				MiddleName = names(1)
-			End If
+			' The second token is the middle name, also when a suffix such as JR follows; the
+			' step below sets Suffix to the third token.
+			MiddleName = names(1)
 		End If
 		If names.Length > 2 Then
 			' Any non-empty third token becomes the suffix, recognised or not. The empty check

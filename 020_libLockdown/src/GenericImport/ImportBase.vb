@@ -75,7 +75,6 @@ Public MustInherit Class ImportBase
         Dim iLine As Integer = 0
         Dim iColumn As Integer = 0
         Dim parseFailure As Boolean = False
-        Dim subField As DateCombineParser
         ' Each pass loads one record set (for example one source file). A failure in one set is
         ' logged and the loop moves on to the next set.
         While Me._RecordSource.LoadRecords
@@ -95,16 +94,7 @@ Public MustInherit Class ImportBase
                     Me._IdentityField.SetValue(uRec.UnparsedValues(Me._IdentityField.Position))
 
                     For Each field As ImportField In _DataFields
-                        For Each parser As FieldParser In field.Parsers
-                            ' The exact type is compared, so a class derived from
-                            ' DateCombineParser is not combined here.
-                            If parser.GetType Is GetType(DateCombineParser) Then
-                                subField = parser
-                                ' Components hold the column positions of the three parts to
-                                ' combine; CInt requires each one to be numeric.
-                                subField.Combine(uRec.UnparsedValues(CInt(subField.Components(0))), uRec.UnparsedValues(CInt(subField.Components(1))), uRec.UnparsedValues(CInt(subField.Components(2))))
-                            End If
-                        Next
+                        CombineDateParts(field, uRec.UnparsedValues)
                         ' parseFailure is False while a field is being read and True once it has
                         ' been read, so the catch reports a column only for errors raised while
                         ' reading a field.
@@ -142,6 +132,23 @@ Public MustInherit Class ImportBase
     End Function
 
     ''' <summary>
+    ''' Combines the field's DateCombineParser parsers from the record's values, in both import loops.
+    ''' </summary>
+    Private Shared Sub CombineDateParts(ByVal field As ImportField, ByVal UnparsedValues() As String)
+        Dim subField As DateCombineParser
+        For Each parser As FieldParser In field.Parsers
+            ' The exact type is compared, so a class derived from
+            ' DateCombineParser is not combined here.
+            If parser.GetType Is GetType(DateCombineParser) Then
+                subField = parser
+                ' Components hold the column positions of the three parts to
+                ' combine; CInt requires each one to be numeric.
+                subField.Combine(UnparsedValues(CInt(subField.Components(0))), UnparsedValues(CInt(subField.Components(1))), UnparsedValues(CInt(subField.Components(2))))
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Conducts import operation.  Failed record imports are ignored.
     ''' </summary>
     ''' <returns></returns>
@@ -151,7 +158,6 @@ Public MustInherit Class ImportBase
         Dim iColumn As Integer = 0
         Dim parseFailure As Boolean = False
         Dim returnString As String
-        Dim subField As DateCombineParser
         While Me._RecordSource.LoadRecords
             Try
                 ' Reset per record set, so one bad record marks only its own set as failed.
@@ -171,12 +177,7 @@ Public MustInherit Class ImportBase
                         Me._IdentityField.SetValue(oRecord.UnparsedValues(Me._IdentityField.Position))
 
                         For Each field As ImportField In _DataFields
-                            For Each parser As FieldParser In field.Parsers
-                                If parser.GetType Is GetType(DateCombineParser) Then
-                                    subField = parser
-                                    subField.Combine(oRecord.UnparsedValues(CInt(subField.Components(0))), oRecord.UnparsedValues(CInt(subField.Components(1))), oRecord.UnparsedValues(CInt(subField.Components(2))))
-                                End If
-                            Next
+                            CombineDateParts(field, oRecord.UnparsedValues)
                             If oRecord.UnparsedValues.Length > field.Position Then
                                 field.Clear()
                                 field.SetValue(oRecord.UnparsedValues(field.Position))
