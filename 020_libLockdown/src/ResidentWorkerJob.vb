@@ -292,6 +292,7 @@ Public Class ResidentWorkerJobList
                 ' later save does not delete it from the database. Exit For must follow, because
                 ' going on over a changed Rows collection throws.
                 _table.Rows.Remove(row)
+                Result = True
                 Exit For
             End If
         Next
