@@ -252,11 +252,12 @@ Public Class RestrictionAssignmentList
                 ' Rows.Remove detaches the row from the table rather than marking it deleted, so a
                 ' later update does not delete the row from the database.
                 CType(Me._table, DataTable).Rows.Remove(row)
-                ' Only the first row with a matching ID is removed. Exit For is needed because the
-                ' row collection has just changed.
-                Exit For
+                ' Only the first row with a matching ID is removed. Returning at once is needed
+                ' because the row collection has just changed.
+                Return True
             End If
         Next
+        Return False
     End Function
 
     Public Overrides Function GetEnumerator() As System.Collections.Generic.IEnumerator(Of RestrictionAssignment)
