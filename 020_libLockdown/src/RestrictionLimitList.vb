@@ -299,9 +299,10 @@ Public Class RestrictionLimitList
         For Each drRestrictionLimit As dsRestrictionLimits.RestrictionLimitsRow In _table.Rows
             If drRestrictionLimit.RestrictionLimitID = value.RestrictionLimitID Then
                 _table.Rows.Remove(drRestrictionLimit)
-                Exit For
+                Return True
             End If
         Next
+        Return False
     End Function
     Public Overrides Sub Remove(value As Object)
         Me.Remove(DirectCast(value, RestrictionLimit))
