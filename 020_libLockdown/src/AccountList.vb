@@ -2070,6 +2070,7 @@ Public Class AccountList
         For Each DR In _table.Rows
             If DR.AccountID = value.AccountID Then
                 _table.Rows.Remove(DR)
+                Remove = True
                 Exit For
             End If
         Next

@@ -249,6 +249,7 @@ Public Class FacilityList
                 ' Exit For is needed because changing the rows collection during For Each would
                 ' fail on the next step.
                 _table.Rows.Remove(oFound)
+                Remove = True
                 Exit For
             End If
         Next

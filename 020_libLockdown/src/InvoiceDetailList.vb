@@ -1703,6 +1703,7 @@ Public Class InvoiceDetailList
         For Each r In _table.Rows
             If r.InvoiceDetailID = value.InvoiceDetailID Then
                 _table.Rows.Remove(r)
+                Remove = True
                 ' Exit For is required because the row was just removed from the collection being
                 ' walked. Rows.Remove takes the row out of the table rather than marking it
                 ' deleted, so no delete is left pending for a later update.

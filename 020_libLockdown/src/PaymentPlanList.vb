@@ -272,6 +272,7 @@ Public Class PaymentPlanList
                 ' Rows.Remove detaches the row instead of marking it Deleted, so this only drops
                 ' it from the loaded list. Only the first row with that ID is removed.
                 _table.Rows.Remove(row)
+                Remove = True
                 Exit For
             End If
         Next

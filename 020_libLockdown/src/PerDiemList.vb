@@ -186,6 +186,7 @@ Public Class PerDiemList : Inherits TableCollectionBase(Of PerDiem)
         For Each row In Me._table.Rows
             If row.PerDiemID = value.PerDiemID Then
                 Me._table.Rows.Remove(row)
+                Remove = True
                 Exit For
             End If
         Next

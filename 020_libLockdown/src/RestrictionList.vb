@@ -464,6 +464,7 @@ Public Class RestrictionList
                 ' collection being iterated has just changed. Only the first matching row is
                 ' removed.
                 _table.Rows.Remove(dr)
+                Remove = True
                 Exit For
             End If
         Next

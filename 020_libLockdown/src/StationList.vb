@@ -107,6 +107,7 @@ Public Class StationList
         For Each row As dsStations.StationsRow In Me._table.Rows
             If row.StationID = value.StationID Then
                 Me._table.Rows.Remove(row)
+                Remove = True
                 Exit For
             End If
         Next

@@ -478,6 +478,7 @@ Public Class WorkSignoutsList
                 For Each row As clDatabase.dsWorkSignouts.WorkSignoutsRow In _table.Rows
                     If row.WorkSignoutID = value.WorkSignoutID Then
                         _table.Rows.Remove(row)
+                        Remove = True
                     End If
                 Next
             Catch exp As System.InvalidOperationException

@@ -587,6 +587,7 @@ Public Class SiteList
         For Each ThisSite As dsSites.SitesRow In _table.Rows
             If ThisSite.SiteID = value.SiteID Then
                 _table.Rows.Remove(ThisSite)
+                Remove = True
                 Exit For
             End If
         Next
