@@ -168,6 +168,7 @@ Public Class RestrictionOverrideList
 
     Public Overrides Function Remove(ByVal value As RestrictionOverride) As Boolean
         Dim row As clDatabase.dsRestrictionOverrides.RestrictionOverridesRow
+        Dim removed As Boolean = False
 
         If _bFilterActive Then
             Throw New Exception("Remove attempted with filter active")
@@ -179,11 +180,13 @@ Public Class RestrictionOverrideList
                 If row.RestrictionOverrideID = value.RestrictionOverrideID Then
                     ' Rows.Remove takes the row out of the table rather than marking it deleted.
                     _table.Rows.Remove(row)
+                    removed = True
                 End If
             Next
 
         End If
 
+        Return removed
     End Function
 
     Public Overrides Function GetEnumerator() As System.Collections.Generic.IEnumerator(Of RestrictionOverride)
