@@ -132,10 +132,10 @@ Public Class RestrictionRuleList
         Dim row As dsRestrictionRules.RestrictionRulesRow
         For Each row In _table.Rows
             If row.RestrictionRuleID = value.RestrictionRuleID Then
-                ' Exit For must follow the removal at once. Continuing the For Each over a changed
+                ' Return must follow the removal at once. Continuing the For Each over a changed
                 ' Rows collection would throw.
                 _table.Rows.Remove(row)
-                Exit For
+                Return True
             End If
         Next
     End Function
