@@ -25,7 +25,7 @@ Public Class RunProcessAsUser
         Public lpReserved As Int32            ' !!! must be set at Int32
         <MarshalAs(UnmanagedType.LPTStr)> Public lpDesktop As String
         <MarshalAs(UnmanagedType.LPTStr)> Public lpTitle As String
-        Public dwX As Long
+        Public dwX As Int32
         Public dwY As Int32
         Public dwXSize As Int32
         Public dwYSize As Int32
@@ -45,6 +45,10 @@ Public Class RunProcessAsUser
 
     <DllImport("C:\\Windows\\System32\\advapi32.dll")> _
     Public Shared Function CreateProcessWithLogonW(<MarshalAs(UnmanagedType.LPWStr)> ByVal lpUsername As String, <MarshalAs(UnmanagedType.LPWStr)> ByVal lpDomain As String, <MarshalAs(UnmanagedType.LPWStr)> ByVal lpPassword As String, ByVal dwLogonFlags As Int32, <MarshalAs(UnmanagedType.LPWStr)> ByVal lpApplicationName As String, <MarshalAs(UnmanagedType.LPWStr)> ByVal lpCommandLine As String, ByVal lpCreationFlags As Int32, ByVal lpVoid As Int32, <MarshalAs(UnmanagedType.LPWStr)> ByVal lpCurrentDirectory As String, ByRef lpStartupInfo As STARTUP_INFO, ByRef lpProcessInfo As libLockdown.RunProcessAsUser.PROCESS_INFO) As Boolean
+    End Function
+
+    <DllImport("kernel32.dll", SetLastError:=True)> _
+    Private Shared Function CloseHandle(ByVal hObject As IntPtr) As Boolean
     End Function
 
 
@@ -76,7 +80,7 @@ Public Class RunProcessAsUser
         Dim paramDomain As String = strDomain
         Dim paramArguments As String
         If strArguments = "" Then
-            paramArguments = 1
+            paramArguments = strCMD
         Else
             paramArguments = strArguments
         End If
@@ -97,10 +101,13 @@ Public Class RunProcessAsUser
             ' Zero means the account could not start the process. The command is then run as the
             ' current user before the message is shown.
             If success = 0 Then
-                Dim cmdToStart As String = paramCommandLine & paramArguments
+                Dim cmdToStart As String = paramCommandLine & " " & strArguments
 
                 Shell(cmdToStart, AppWinStyle.NormalFocus)
                 Windows.Forms.MessageBox.Show("The upgrade failed to start with the provided credentials.  Attempting to run with the current user's credentials." & vbCrLf & vbCrLf & "If the current user doesn't have the required permissions, you need to log on with one who does and update the credentials in Lockdown.", "Upgrade Failed", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error)
+            Else
+                CloseHandle(procInfo.hThread)
+                CloseHandle(procInfo.hProcess)
             End If
         Catch ex As Exception
             MsgBox(ex.ToString)
@@ -151,6 +158,7 @@ Public Class RunProcessAsUser
 
             ' Finally!  Start the process with the proper credentials.
             p.Start()                 ' It's outta here!!!
+            p.Dispose()
         Catch ex As Exception
             ' Any failure with the given account, such as a wrong password, falls back to the
             ' current user. A failure there is only shown, not rethrown.
