@@ -175,6 +175,9 @@ Public Class SELROLORKioskTransactionIO
             Return ""
         End If
         Entities.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, Item.ResidentIDString)
+        If Entities.Count = 0 Then
+            Throw New Exception("Kiosk Transaction with GUID " & Item.GUID.ToString & " has no resident with ID " & Item.ResidentIDString)
+        End If
 
 
         ' The resident is resolved from ResidentIDString, not from the file's EntityID. The ID
@@ -247,7 +250,8 @@ Public Class SELROLORKioskTransactionIO
     ''' <summary>
     ''' Writes one file per call holding only KioskTrans. The name is KioskTransaction, then the ID,
     ''' then MMddyyyyhhmmss on a 12-hour clock with no AM/PM marker; ID 42 gives KioskTransaction42
-    ''' followed by the timestamp. Always returns True, and failures only reach the event log.
+    ''' followed by the timestamp. A failure to build the line or write the file is logged and
+    ''' thrown to the caller.
     ''' </summary>
     Public Function Export() As Boolean
 
@@ -265,6 +269,7 @@ Public Class SELROLORKioskTransactionIO
 
         Catch ex As Exception
             EventLogEntry(Me.GetType, ex.Message, EventLogType.Error)
+            Throw
         End Try
 
         Return True
@@ -273,8 +278,8 @@ Public Class SELROLORKioskTransactionIO
     End Function
 
     ''' <summary>
-    ''' Appends one line with no trailing line break. Errors are logged and swallowed, so anything
-    ''' appended before a failure stays in _FileContents.
+    ''' Appends one line with no trailing line break. Errors are logged and rethrown, so Export does
+    ''' not write a partial line out as a file.
     ''' </summary>
     Private Sub ExportTransLine()
         Try
@@ -301,7 +306,7 @@ Public Class SELROLORKioskTransactionIO
             ' Semicolons and CRLF are removed so the comment cannot split into extra fields or
             ' lines.
             _FileContents.Append(_KioskTrans.Comment.Replace(";", "").Replace(vbCrLf, "") & ";")
-            _FileContents.Append(_KioskTrans.Depositor & ";")
+            _FileContents.Append(StripSeparator(_KioskTrans.Depositor) & ";")
             _FileContents.Append(Convert.ToBase64String(_KioskTrans.CCNumber) & ";")
             _FileContents.Append(_KioskTrans.CCAuthorization & ";")
             _FileContents.Append(_KioskTrans.CCLocation & ";")
@@ -315,14 +320,14 @@ Public Class SELROLORKioskTransactionIO
             _FileContents.Append(_KioskTrans.GUID & ";")
             _FileContents.Append(_KioskTrans.OtherFee & ";")
             _FileContents.Append(_KioskTrans.PhoneAccount & ";")
-            _FileContents.Append(_KioskTrans.DepositorFirstName & ";")
-            _FileContents.Append(_KioskTrans.DepositorLastName & ";")
-            _FileContents.Append(_KioskTrans.Address & ";")
-            _FileContents.Append(_KioskTrans.Address2 & ";")
-            _FileContents.Append(_KioskTrans.City & ";")
-            _FileContents.Append(_KioskTrans.State & ";")
-            _FileContents.Append(_KioskTrans.ZIP & ";")
-            _FileContents.Append(_KioskTrans.LastExportError & ";")
+            _FileContents.Append(StripSeparator(_KioskTrans.DepositorFirstName) & ";")
+            _FileContents.Append(StripSeparator(_KioskTrans.DepositorLastName) & ";")
+            _FileContents.Append(StripSeparator(_KioskTrans.Address) & ";")
+            _FileContents.Append(StripSeparator(_KioskTrans.Address2) & ";")
+            _FileContents.Append(StripSeparator(_KioskTrans.City) & ";")
+            _FileContents.Append(StripSeparator(_KioskTrans.State) & ";")
+            _FileContents.Append(StripSeparator(_KioskTrans.ZIP) & ";")
+            _FileContents.Append(StripSeparator(_KioskTrans.LastExportError) & ";")
             _FileContents.Append(_KioskTrans.PhoneProviderID & ";")
             _FileContents.Append(_KioskTrans.DepositorPhone & ";")
             ' The 39th field is the facility kiosk code from user settings, not a transaction
@@ -332,7 +337,13 @@ Public Class SELROLORKioskTransactionIO
 
         Catch ex As Exception
             EventLogEntry(Me.GetType, ex.Message, EventLogType.Error)
+            Throw
         End Try
 
     End Sub
+
+    Private Shared Function StripSeparator(ByVal Value As String) As String
+        If Value Is Nothing Then Return Value
+        Return Value.Replace(";", "")
+    End Function
 End Class
