@@ -17,12 +17,12 @@ Public Class SELROLORResidentExport
     End Property
 
     ''' <summary>
-    ''' The file name ends with an MMddyyyyhhmmss timestamp on a 12-hour clock. Always returns True,
-    ''' and errors only reach the event log.
+    ''' The file name ends with an MMddyyyyHHmmss timestamp on a 24-hour clock. Returns False when the
+    ''' export fails, and errors are written to the event log.
     ''' </summary>
     Public Function Export() As Boolean
 
-        FileName = Path.Combine(GlobalSettings.UserOptions.SELROLORResidentExportFolder, "ResidentExport" & Date.Now.ToString("MMddyyyyhhmmss") & ".txt")
+        FileName = Path.Combine(GlobalSettings.UserOptions.SELROLORResidentExportFolder, "ResidentExport" & Date.Now.ToString("MMddyyyyHHmmss") & ".txt")
 
         Try
             For Each Resident As FinancialEntity In _ActiveResidents
@@ -34,6 +34,7 @@ Public Class SELROLORResidentExport
 
         Catch ex As Exception
             EventLogEntry(Me.GetType, ex.Message, EventLogType.Error)
+            Return False
         End Try
 
         Return True
