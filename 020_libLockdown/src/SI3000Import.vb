@@ -46,10 +46,11 @@ Public Class SI3000Import
         ' The line is trimmed first so indented tags still match. Lines without a known tag are
         ' ignored.
         Line = Line.Trim
+        If Line.LastIndexOf("<"c) = 0 Then Line &= "<"
         If Line.StartsWith(SSNKey) Then
             ' The value lies between the opening tag and the last "<". For example,
-            ' "<T2_SEX>F</T2_SEX>" gives F. With no closing tag, the last "<" is at 0, the length
-            ' is negative, and Substring throws.
+            ' "<T2_SEX>F</T2_SEX>" gives F. With no closing tag, the value runs to the end of
+            ' the line.
             _SSN = Line.Substring(SSNKey.Length, Line.LastIndexOf("<"c) - SSNKey.Length)
         ElseIf Line.StartsWith(GenderKey) Then
             _Gender = Line.Substring(GenderKey.Length, Line.LastIndexOf("<"c) - GenderKey.Length)
