@@ -9,6 +9,7 @@ Public Class SMARTPodKioskOrderCSVImport
   Private ResidentIDs As New ArrayList
   Private OrderCodes As New ArrayList
   Private _SalesEntity As FinancialEntity
+  Private _NewPreorders As New Hashtable
 
   ''' <summary>
   ''' Column layout: resident ID in columns 0-9, order code in 10-13, quantity in 14-15. That is 16
@@ -93,6 +94,9 @@ Public Class SMARTPodKioskOrderCSVImport
             myInventoryProduct = myInventoryProductList.Find(InventoryProductList.FindEnum.ByProductID, myOrderCodeProductHash(inputLine.ItemID))
             If Not myInventoryProduct Is Nothing Then
               myPreorder = myPreOrderList.Find(CInt(myFinancialEntity.EntityID), CLng(myInventoryProduct.ProductID))
+              If myPreorder Is Nothing Then
+                myPreorder = CType(_NewPreorders(myFinancialEntity.EntityID & "|" & myInventoryProduct.ProductID), Preorder)
+              End If
               CreateLockdownOrder(myFinancialEntity, myInventoryProduct, myPreorder, inputLine.Quantity)
             Else
               Throw New Exception("Could not find inventory product.")
@@ -162,9 +166,10 @@ Public Class SMARTPodKioskOrderCSVImport
     PreOrder.CheckRestrictions = False
     PreOrder.SetQuantity(Resident, Quantity, Nothing, InventoryProduct)
 
-    ' A preorder created above is inserted. One passed in from the loaded list is updated.
+    ' A preorder created above is inserted. One passed in from the loaded list or created earlier in this import is updated.
     If PreOrder.IsNew Then
       PreOrder.DBNew()
+      _NewPreorders(Resident.EntityID & "|" & InventoryProduct.ProductID) = PreOrder
     Else
       PreOrder.DBUpdate()
     End If
