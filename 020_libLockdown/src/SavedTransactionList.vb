@@ -175,12 +175,13 @@ Public Class SavedTransactionList
         Dim row As dsSavedTransactions.SavedTransactionsRow
         For Each row In _table.Rows
             If row.SavedTransactionID = value.SavedTransactionID Then
-                ' Exit For must follow the removal at once. Continuing the For Each over a changed
+                ' Return must follow the removal at once. Continuing the For Each over a changed
                 ' Rows collection would throw.
                 _table.Rows.Remove(row)
-                Exit For
+                Return True
             End If
         Next
+        Return False
     End Function
 
 #Region "EnumeratorStuff"
