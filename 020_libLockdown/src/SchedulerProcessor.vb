@@ -38,7 +38,7 @@ Public Class CommissaryBalanceSource
     ' instance.
     If Not Entity.GUIDRef = CollectCommissaryBalance.ResidentGuid Then Throw New Exception("Entity and RemoteBalance must have matching guids")
 
-    _Balance = Balance
+    _Balance = CollectCommissaryBalance.Balance
     _Entity = Entity
     _Type = Types.Remote
     _BalanceID = CollectCommissaryBalance.PaymentTransactionID
