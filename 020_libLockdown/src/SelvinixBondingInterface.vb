@@ -195,17 +195,17 @@ Public Class SelvinixBondingInterface
                         Dim Resident As FinancialEntity
                         ' An existing bond is one whose detail CauseNumber equals the Oracle
                         ' BOND_ID.
-                        _BondsInOracle.Details.CopyInto(BondDetails.BaseDataset, "CauseNumber = '" & Bond.Bond_ID & "'", DataViewRowState.CurrentRows)
+                        _BondsInOracle.Details.CopyInto(BondDetails.BaseDataset, "CauseNumber = '" & Bond.Bond_ID.Replace("'", "''") & "'", DataViewRowState.CurrentRows)
                         ' The resident is looked up in this order: loaded list by SSNString,
                         ' loaded list by BookingID, database by resident ID string, then database
                         ' by booking ID. If none matches, the exception goes to the row's Catch.
-                        _AllResidents.CopyInto(BondResidents.BaseDataset, "SSNString = '" & Bond.InmateID & "'", DataViewRowState.CurrentRows)
+                        _AllResidents.CopyInto(BondResidents.BaseDataset, "SSNString = '" & Bond.InmateID.Replace("'", "''") & "'", DataViewRowState.CurrentRows)
 
                         'First find the resident.
                         If BondResidents.Count > 0 Then
                             Resident = BondResidents.Item(0)
                         Else
-                            _AllResidents.CopyInto(BondResidents.BaseDataset, "BookingID = '" & Bond.BookingID & "'", DataViewRowState.CurrentRows)
+                            _AllResidents.CopyInto(BondResidents.BaseDataset, "BookingID = '" & Bond.BookingID.Replace("'", "''") & "'", DataViewRowState.CurrentRows)
                             If BondResidents.Count > 0 Then
                                 Resident = BondResidents.Item(0)
 
@@ -468,7 +468,7 @@ Public Class SelvinixBondingInterface
 
     ''' <summary>
     ''' Builds a quoted list such as ('-1','A1','B''2'). The '-1' entry keeps the list non-empty,
-    ''' and quotes inside values are doubled. Any read error is ignored, leaving only ('-1').
+    ''' and quotes inside values are doubled. Any read error is passed on to the caller.
     ''' </summary>
     Private Function BuildCauseIDList() As String
 
@@ -486,7 +486,7 @@ Public Class SelvinixBondingInterface
                 ReturnList &= ",'" & DBToString(Reader.Item(0)).Trim.Replace("'", "''") & "'"
             End While
         Catch ex As Exception
-
+            Throw
         Finally
             Connection.Close()
         End Try
