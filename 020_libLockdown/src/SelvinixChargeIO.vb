@@ -64,6 +64,7 @@ Public Class SelvinixChargeIO
         Cmd.CommandType = CommandType.Text
         Cmd.Connection = Connection
         Connection.Open()
+        Try
         Reader = Cmd.ExecuteReader()
         If Reader Is Nothing Then
             EventLogEntry(Me.GetType(), "Can't open data reader to database.", EventLogType.Error)
@@ -90,6 +91,10 @@ Public Class SelvinixChargeIO
                 End If
             End While
         End If
+        Finally
+            If Reader IsNot Nothing Then Reader.Close()
+            Connection.Close()
+        End Try
 
         Return Message
     End Function
