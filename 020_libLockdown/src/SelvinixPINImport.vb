@@ -67,6 +67,7 @@ Public Class SelvinixPINImport
                 LogToLog4Net("Executing reader", EventLogType.Debug, New LogWrapper(Me.GetType()))
                 Dim femod As FinancialEntity
                 While orv.Read
+                    Dim idn As String = Nothing
                     Try
                         SBLog = New System.Text.StringBuilder
                         Try
@@ -84,7 +85,7 @@ Public Class SelvinixPINImport
 
                         ' The trimmed IDN is used both for the account lookup and for the later
                         ' delete.
-                        Dim idn As String = DBToString(orv.Item(SelvinixFormat.IDN)).Trim
+                        idn = DBToString(orv.Item(SelvinixFormat.IDN)).Trim
                         flist.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, idn)
                         ' Rows whose IDN matches no account are not queued for deletion, so they
                         ' are read again on the next run.
@@ -98,7 +99,7 @@ Public Class SelvinixPINImport
                         success = True
                     Catch ex As Exception
                         success = False
-                        EventLogEntry(Me.GetType, "Failed to save record with IDN " & femod.ResidentIDString & ": " & ex.Message, EventLogType.Error)
+                        EventLogEntry(Me.GetType, "Failed to save record with IDN " & idn & ": " & ex.Message, EventLogType.Error)
                     End Try
                 End While
             Finally
