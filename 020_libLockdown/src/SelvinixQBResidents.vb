@@ -68,8 +68,8 @@ Public Class SelvinixQBResidents
                 mod_resident.ResidentIDString = l.ResidentID.Trim
             Else
                 mod_resident = _Residents.Item(0)
-                ' Replaces the account's existing comment with a note naming this line's account.
-                mod_resident.Comment = vbCrLf & "Transactions from duplicate quickbooks account " & l.LastName & "," & l.FirstName & " " & l.MiddleName & " " & l.ResidentID & vbCrLf & " are included in this account."
+                ' Appends a note naming this line's account to the account's existing comment.
+                mod_resident.Comment = mod_resident.Comment & vbCrLf & "Transactions from duplicate quickbooks account " & l.LastName & "," & l.FirstName & " " & l.MiddleName & " " & l.ResidentID & vbCrLf & " are included in this account."
             End If
             If Lines.Contains(l.ResidentID) Then
                 DupeFile.WriteLine(Lines(l.ResidentID))
@@ -142,8 +142,8 @@ Public Class SelvinixQBResidents
                 sname(i) = sname(i).Replace("**WATCH**", "")
                 sname(i) = sname(i).Replace("**8WATCH**", "")
                 sname(i) = sname(i).Replace("*8WATCH**OWES", "")
-                ' Removes "OWES" anywhere inside a token, not only as a whole word.
-                sname(i) = sname(i).Replace("OWES", "")
+                ' Removes "OWES" only when it is the whole token, not letters inside a name.
+                If sname(i).Trim("*"c) = "OWES" Then sname(i) = ""
                 sname(i) = sname(i).Replace("*", "")
             Next
             il.LastName = sname(0)
