@@ -156,6 +156,7 @@ Public Class ServiceWrappers
     MyMocks.Add(TALSALIAServiceMock)
     MyMocks.Add(LockdownTransferMock)
     MyMocks.Add(EdovoServiceMock)
+    Ret = CType(MyMocks.ToArray(GetType(IDebitTimeMock)), IDebitTimeMock())
     Return Ret
   End Function
 
@@ -502,9 +503,9 @@ Public Class ServiceWrappers
       sb.Append(" <inmate_perm_id>0</inmate_perm_id>" & vbCrLf)
       sb.Append("</transaction>" & vbCrLf)
 
-      ReDim bytes(sb.Length)
       Dim txt As New System.Text.UTF8Encoding
-      Buffer.BlockCopy(txt.GetBytes(sb.ToString), 0, bytes, 0, sb.Length)
+      ReDim bytes(txt.GetByteCount(sb.ToString) - 1)
+      Buffer.BlockCopy(txt.GetBytes(sb.ToString), 0, bytes, 0, bytes.Length)
       bResponse = oClient.UploadData(Endpoint, bytes)
       ' The reply is decoded as UTF-8. LoadXml throws an XmlException if the reply is empty or not
       ' well-formed XML.
