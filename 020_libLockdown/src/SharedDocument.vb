@@ -233,10 +233,12 @@ Public Class SharedDocument 'kind of an abuse but this was closest class I could
                 shrdDocs.Item(0).Delete()
                 shrdDocs.DBUpdate()
                 GlobalSettings.Database.CommitTransaction()
+                Return True
             Catch ex As Exception
                 GlobalSettings.Database.RollbackTransaction()
             End Try
         End If
+        Return False
     End Function
     ''' <summary>
     ''' This loads the document's data just to test whether it exists.
@@ -297,7 +299,7 @@ Public Class SharedDocument 'kind of an abuse but this was closest class I could
         Dim shrdDocs = New SharedDocumentList()
         shrdDocs.DBFindByNameAndType(name, Type)
         ' When no document matches, this falls through to Upload. Upload rethrows on failure,
-        ' while a failure in the update branch below is rolled back and not raised.
+        ' and a failure in the update branch below is rolled back and rethrown.
         If shrdDocs.Count = 0 Then
             Upload(stream, name, Type)
         Else
@@ -317,6 +319,7 @@ Public Class SharedDocument 'kind of an abuse but this was closest class I could
                 GlobalSettings.Database.CommitTransaction()
             Catch ex As Exception
                 GlobalSettings.Database.RollbackTransaction()
+                Throw
             End Try
         End If
     End Sub
