@@ -156,6 +156,7 @@ Public Class SharedDocumentList
                          _table.Rows.Remove(row)
                      End Sub)
 
+        retval = rows.Count > 0
         Return retval
     End Function
 
