@@ -309,7 +309,7 @@ Public Module FeatureSetting
     ''' <remarks></remarks>
     Public Function GetDisplayTime(ByVal Time As Integer) As String
         Dim DisplayTime As String = ""
-        If Time = 0 Then
+        If Time = 0 Or Time = 24 Then
             DisplayTime = "12:00 AM"
         End If
         If Time > 0 And Time < 12 Then
@@ -318,7 +318,7 @@ Public Module FeatureSetting
         If Time = 12 Then
             DisplayTime = "12:00 PM"
         End If
-        If Time > 12 Then
+        If Time > 12 And Time <> 24 Then
             DisplayTime = (Time - 12).ToString + ":00 PM"
         End If
         Return DisplayTime
