@@ -139,14 +139,14 @@ Public Class ShieldwareInterface
 
 #Region "Functions"
     ''' <summary>
-    ''' Fields are returned untrimmed, except that leading zeros are removed from InmateID. A line
+    ''' Fields are returned untrimmed, except that leading white space and zeros are removed from InmateID. A line
     ''' with fewer than 15 fields throws an index error, and extra fields are ignored.
     ''' </summary>
     Private Function ParseSmartResidentLine(ByVal Line As String, ByVal LineNumber As Integer) As ImportLine
         Dim Fields() As String = Line.Split(";"c)
 
         ParseSmartResidentLine.InternalBookingID = Fields(LockdownGenericFormat.InternalBookingID)
-        ParseSmartResidentLine.InmateID = Fields(LockdownGenericFormat.InmateID).TrimStart("0"c)
+        ParseSmartResidentLine.InmateID = Fields(LockdownGenericFormat.InmateID).TrimStart().TrimStart("0"c)
         ParseSmartResidentLine.LastName = Fields(LockdownGenericFormat.LastName)
         ParseSmartResidentLine.FirstName = Fields(LockdownGenericFormat.FirstName)
         ParseSmartResidentLine.MiddleName = Fields(LockdownGenericFormat.MiddleName)
