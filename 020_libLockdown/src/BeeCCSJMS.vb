@@ -106,9 +106,8 @@ Public Class BeeCCSJMS
                 Else
                     ThisResident.Gender = "M"
                 End If
-                ' A date that failed to parse arrives here as 1900-01-01 and is stored like any
-                ' other date.
-                If IsDate(ParseLine.DateofBirth) Then
+                ' A birth date that failed to parse arrives here as 1900-01-01 and is not stored.
+                If ParseLine.DateofBirth <> New DateTime(1900, 1, 1) Then
                     ThisResident.Birthday = ParseLine.DateofBirth
                 End If
                 If IsDate(ParseLine.BookInDate) Then

@@ -130,7 +130,7 @@ Public Class NewWorldResidentIOMSD
                 ' processing of this line.
                 TmpFin.EthnicCode = CInt(TmpLine.EthnicGroup)
                 TmpFin.HeldForAgency = TmpLine.InmateType
-                If IsDate(TmpLine.DOB) = True Then TmpFin.Birthday = TmpLine.DOB
+                If TmpLine.DOB <> New Date(1900, 1, 1) Then TmpFin.Birthday = TmpLine.DOB
 
                 If TmpFin.IsNew = True Then
                     TmpFin.OpenEntity(GlobalSettings.Database, 0, Transaction.AddTypeEnum.Import, "", GlobalSettings.UserOptions.AdmitKitEnabled(""), Date.Now, Date.Now, "", 0, 0, GlobalSettings.UserOptions.SecondAdmitKitEnabled(""))

@@ -86,7 +86,7 @@ Public Class SoutheasternSoftwareResidentImport
                 ' during parsing, so CInt converts it back to that number.
                 MyEntity.EthnicCode = CInt(MyLine.EthnicGroup)
                 MyEntity.SocialSecurityID = MyLine.SSN.Trim
-                If IsDate(MyLine.DOB) Then
+                If MyEntity.IsNew OrElse MyLine.DOB <> New DateTime(1900, 1, 1) Then
                     MyEntity.Birthday = MyLine.DOB
                 End If
 
@@ -116,6 +116,8 @@ Public Class SoutheasternSoftwareResidentImport
                         If MyEntity.GetPrimaryAccountBalance = 0 Then
                             MyEntity.ReleaseResidentOrig(FinancialEntity.ResidentReleaseType.ReleasedAdmin, "", "AUTOMATIC RELEASE", 0, False, 0, False, DateNow, DateNow, "", 0, 0, Nothing,
                              Globals.GlobalSettings.UserOptions.AutoPaymentRefundEnabled)
+                        Else
+                            MyEntity.DBUpdate()
                         End If
                     Else
                         'do nothing - no change
@@ -194,6 +196,7 @@ Public Class SoutheasternSoftwareResidentImport
 
                         _ClosedResidents += 1
                     Catch Ex As Exception
+                        EventLogEntry(Me.GetType, "Southern Software Sync: Could not close resident " & resident.ResidentIDString & ": " & Ex.Message, EventLogType.Information)
                     End Try
 
                 End If

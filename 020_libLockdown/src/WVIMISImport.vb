@@ -133,7 +133,7 @@ Public Class WVIMISImport
                     Entity.Location3 = nLine.Section
                     Entity.Location4 = nLine.Room
                     Entity.BookInDate = nLine.BookingDate
-                    Entity.Birthday = nLine.Birthday
+                    If nLine.Birthday <> New Date(1900, 1, 1) Then Entity.Birthday = nLine.Birthday
                     ' New residents are opened with a zero amount, inactive ones are reopened,
                     ' and active ones are updated in place. Bed and booking number are not
                     ' stored.

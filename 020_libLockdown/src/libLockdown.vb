@@ -109,7 +109,7 @@ Public Class FenbedexGenericResidentImport
                 Resident.PhoneOrderID = LineData.InternalBookingID.Trim
             End If
             If IsDate(LineData.BookinDate) Then Resident.BookInDate = CDate(LineData.BookinDate)
-            If IsDate(LineData.DateofBirth) Then Resident.Birthday = CDate(LineData.DateofBirth)
+            If IsDate(LineData.DateofBirth) AndAlso CDate(LineData.DateofBirth) <> New Date(1900, 1, 1) Then Resident.Birthday = CDate(LineData.DateofBirth)
             ' Only file level 1 maps to privilege 4. Every other level, including the default
             ' filled in for a blank column, maps to the default level.
             If LineData.PrivilegeLevel = 1 Then
