@@ -110,6 +110,8 @@ Public Class SouthernSoftwareAlternateResidentIO
                     ' A resident with a nonzero primary balance stays active.
                     If MyEntity.GetPrimaryAccountBalance = 0 Then
                         MyEntity.CloseEntity()
+                    Else
+                        MyEntity.DBUpdate()
                     End If
                 Else
                     ' This handles both active residents still marked ACTIVE and inactive
