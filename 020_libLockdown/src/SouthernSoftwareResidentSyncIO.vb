@@ -165,7 +165,7 @@ Public Class SouthernSoftwareResidentSyncIO
                 TargetResident.Location3 = tData.Cell.Trim
                 TargetResident.Location4 = tData.Bed.Trim
                 TargetResident.EntityGroup = FinancialEntity.EntityGroupEnum.Resident
-                If IsDate(tData.DOB) Then
+                If tData.DOB <> Date.MinValue Then
                     TargetResident.Birthday = tData.DOB
                 End If
                 ' Only codes 1 to 5 are mapped. Any other value leaves the stored ethnic code
@@ -392,7 +392,7 @@ UseAlternateFormat:
     ''' <summary>
     ''' True only if names, the four location parts, DOB date, gender and both IDs match, the
     ''' resident is active, and the SSN matches. Names and locations compare case-insensitively. IDs
-    ''' and the untrimmed SSN compare case-sensitively. Any gender other than "F" counts as "M". On
+    ''' and the trimmed SSN compare case-sensitively. Any gender other than "F" counts as "M". On
     ''' a match the ID is recorded in _ResidentsFound.
     ''' </summary>
     Private Function ResidentsAreEqual(ByVal LineData As ImportLine, ByVal Resident As FinancialEntity) As Boolean
@@ -407,12 +407,12 @@ UseAlternateFormat:
                String.Compare(Resident.Location2, LineData.Pod.Trim, True) = 0 AndAlso _
                String.Compare(Resident.Location3, LineData.Cell.Trim, True) = 0 AndAlso _
                String.Compare(Resident.Location4, LineData.Bed.Trim, True) = 0 AndAlso _
-               (Not IsDate(LineData.DOB) OrElse Resident.Birthday.ToShortDateString = LineData.DOB.ToShortDateString) AndAlso _
+               (LineData.DOB = Date.MinValue OrElse Resident.Birthday.ToShortDateString = LineData.DOB.ToShortDateString) AndAlso _
                String.Compare(Resident.Gender.ToUpper, IIf(LineData.Gender.ToUpper = "F", "F", "M"), True) = 0 AndAlso _
                String.Compare(Resident.ResidentIDString, LineData.InmateNumber.Trim) = 0 AndAlso _
                String.Compare(Resident.BookingID, LineData.BookingNumber.Trim) = 0 AndAlso _
                Resident.IsActive) OrElse _
-               String.Compare(Resident.SocialSecurityID, LineData.SSN) <> 0 Then
+               String.Compare(Resident.SocialSecurityID, LineData.SSN.Trim) <> 0 Then
             Result = False
             EventLogEntry(Me.GetType, "Resident #" + Resident.ResidentIDString + " does not match.  Updating information.", EventLogType.Information)
         Else
