@@ -5,9 +5,9 @@ Imports System.Net.Security
 
 ''' <summary>
 ''' Pulls current inmates from the Spillman web service and brings the matching resident accounts
-''' and primary contacts in line with them. One call to GetOpenInmates does a whole run. Only
-''' _Inmates is cleared per run, so _BedHash, _LocationHash and _FoundResidentArray carry entries
-''' over from earlier calls on the same instance.
+''' and primary contacts in line with them. One call to GetOpenInmates does a whole run.
+''' _Inmates, _BedHash and _LocationHash are cleared per run, so only _FoundResidentArray can carry
+''' entries over from earlier calls on the same instance.
 ''' </summary>
 Public Class SpillmanWS
 	Private InmateInformationQuery As String
@@ -69,14 +69,16 @@ Public Class SpillmanWS
 
         End Try
 
+        Dim ExpectValue As Boolean = System.Net.ServicePointManager.Expect100Continue
         Try
             ' All database writes up to the commit share one transaction. Any exception rolls them
             ' all back and is rethrown.
             Globals.GlobalSettings.Database.JoinTransaction()
 
             _Inmates.Clear()
+            _LocationHash.Clear()
+            _BedHash.Clear()
 
-            Dim ExpectValue As Boolean = System.Net.ServicePointManager.Expect100Continue
             Dim WSError As Boolean = False
 
             Dim Spillman As ISpillmanService = ServiceWrappers.GetSpillmanWebService(FileName)
@@ -156,6 +158,7 @@ Public Class SpillmanWS
             Next
             Globals.GlobalSettings.Database.CommitTransaction()
         Catch ex As Exception
+            System.Net.ServicePointManager.Expect100Continue = ExpectValue
             Globals.GlobalSettings.Database.RollbackTransaction()
             Throw
         End Try

@@ -71,6 +71,7 @@ Public Class SpillmanWS62plus
         Dim Inmates As Hashtable
         Dim tmpContacts As ContactList
         Dim keys As String()
+        Dim Response As Boolean = Net.ServicePointManager.Expect100Continue
 
         TotalTime.Start()
 
@@ -97,8 +98,6 @@ Public Class SpillmanWS62plus
 
 
             Inmates.Clear()
-
-            Dim Response As Boolean
 
             ' ServicePointManager settings are process-wide, so the current value is kept and put
             ' back once the reply is parsed.
@@ -170,6 +169,7 @@ Public Class SpillmanWS62plus
 
         Catch ex As Exception
 
+            Net.ServicePointManager.Expect100Continue = Response
             ' Rollback the transaction
             Globals.GlobalSettings.Database.RollbackTransaction()
 

@@ -59,14 +59,14 @@ Public Class clSpillmanWS46
         Dim Performance As New HighPerfTimer
         Performance.Start()
 
+        ' Expect100Continue is process-wide. The saved value is put back at the end of the
+        ' loop, or when the run fails.
+        Dim iniExpect100Continue As Boolean = System.Net.ServicePointManager.Expect100Continue
         Try
             Dim DisposeList As New FinancialEntityList
             Dim DisposeContacts As New ContactList
             _ActiveResidents.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident)
             _Contacts.DBFind(ContactList.DBFindEnum.AllForActiveEntities, 0)
-            ' Expect100Continue is process-wide. The saved value is put back at the end of the
-            ' loop.
-            Dim iniExpect100Continue As Boolean = System.Net.ServicePointManager.Expect100Continue
             Spillman.URL = Globals.GlobalSettings.UserOptions.SpillmanWS46Endpoint
             ' Credentials are set only when the username or password is non-blank after trimming.
             If Globals.GlobalSettings.UserOptions.SpillmanWS46Password.Trim.Length > 0 OrElse
@@ -159,6 +159,7 @@ Public Class clSpillmanWS46
 
             Globals.GlobalSettings.Database.CommitTransaction()
         Catch ex As Exception
+            System.Net.ServicePointManager.Expect100Continue = iniExpect100Continue
             Globals.GlobalSettings.Database.RollbackTransaction()
             Throw
         End Try
