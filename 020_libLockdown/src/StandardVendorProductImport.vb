@@ -134,6 +134,11 @@ Public Class StandardVendorProductImport
 
         Cells = Line.Split(";")
 
+        ' A line with fewer than six columns returns an empty SKU, so it is skipped.
+        If Cells.Length <= ImportFormat.CaseCost Then
+            Exit Function
+        End If
+
         With ParseTFProductLine
             .Vendor = Cells(ImportFormat.Vendor)
             .SKU = Cells(ImportFormat.SKU)
