@@ -241,7 +241,7 @@ Partial Public Class LockdownService
                 If Globals.GlobalSettings.UserOptions.WesternUnionResidentIOHourlyUpdatesEnabled Then
                     ' The file name is stamped one hour ahead of the current time. Hourly mode
                     ' adds time of day so that each run gets its own file.
-                    ResidentOutputFile = Path.Combine(ResidentOutputFolder, "Residents_" & DateTime.Now.AddHours(1).ToString("MMddyyyyhhmmss") & ".txt")
+                    ResidentOutputFile = Path.Combine(ResidentOutputFolder, "Residents_" & DateTime.Now.AddHours(1).ToString("MMddyyyyHHmmss") & ".txt")
                 Else
                     ResidentOutputFile = Path.Combine(ResidentOutputFolder, "Residents_" & DateTime.Now.AddHours(1).ToString("MMddyyyy") & ".txt")
                 End If
@@ -338,7 +338,7 @@ Partial Public Class LockdownService
             Catch ex As Exception
                 If file.Exists Then
                     Directory.CreateDirectory(Path.Combine(inputDirectory.FullName, "Failures"))
-                    file.MoveTo(Path.Combine(inputDirectory.FullName, "Failures", file.Name & DateTime.Now.ToString("MMddyyyyhhmmss")))
+                    file.MoveTo(Path.Combine(inputDirectory.FullName, "Failures", file.Name & DateTime.Now.ToString("MMddyyyyHHmmss")))
                 End If
                 EventLogEntry("LCP resident import failed for " & file.Name & ": " & ex.Message, EventLogType.Error)
                 SendQuanerenErrorEmail("LCP resident import failed for " & file.Name & ": " & ex.Message)

@@ -178,7 +178,7 @@ Partial Public Class LockdownService
             End If
             TransactionList.DBFind(True, TransactionList.DBFindEnum.PPLockdownCashDrawer, GlobalSettings.CashDrawer.BankAccountID)
             ' The name carries the time of day as well as the date, unlike the daily formats.
-            pp.FileName = Path.Combine(strExportFolder, "WellsGarderioPositivePay" & Date.Now.ToString("MMddyyyyhhmmss") & ".txt")
+            pp.FileName = Path.Combine(strExportFolder, "WellsGarderioPositivePay" & Date.Now.ToString("MMddyyyyHHmmss") & ".txt")
             If TransactionList.Count > 0 Then
                 pp.Checks = TransactionList
                 pp.Export()
@@ -1012,7 +1012,7 @@ Partial Public Class LockdownService
                             ' files in one pass get distinct names. Three files confirmed at
                             ' 02:05:10 are stamped 020510, 020511 and 020512. i advances only
                             ' after a successful export.
-                            wsTransConfirm.FileName = Path.Combine(GlobalSettings.UserOptions.ICSKioskInterfacePath, "TransConfirm", GlobalSettings.UserOptions.ICSAgencyID.Trim & "_posted_" & (Date.Now.AddSeconds(i)).ToString("yyyyMMddhhmmss") & ".xml")
+                            wsTransConfirm.FileName = Path.Combine(GlobalSettings.UserOptions.ICSKioskInterfacePath, "TransConfirm", GlobalSettings.UserOptions.ICSAgencyID.Trim & "_posted_" & (Date.Now.AddSeconds(i)).ToString("yyyyMMddHHmmss") & ".xml")
                             wsTransConfirm.Export()
                             i = i + 1
                             If fiFile.Exists Then
@@ -1046,7 +1046,7 @@ Partial Public Class LockdownService
                                 End If
                                 ' Failed ACE files are logged and left in the folder, so they are
                                 ' imported again on the next pass.
-                                fiFile.MoveTo(Path.Combine(dirList.FullName, "Archive/" & fiFile.Name & Date.Now.ToString("MMddyyyyhhmmss")))
+                                fiFile.MoveTo(Path.Combine(dirList.FullName, "Archive/" & fiFile.Name & Date.Now.ToString("MMddyyyyHHmmss")))
                             End If
                         Catch ex As Exception
                             EventLogEntry("ACE Interface Error." & vbCrLf & ex.Message, EventLogType.Error)

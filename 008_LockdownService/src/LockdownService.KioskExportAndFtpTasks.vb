@@ -68,7 +68,7 @@ Partial Public Class LockdownService
                                 If IO.Directory.Exists(IO.Path.Combine(diOrders.FullName, "Archive")) = False Then
                                     IO.Directory.CreateDirectory(IO.Path.Combine(diOrders.FullName, "Archive"))
                                 End If
-                                OrderFile.MoveTo(IO.Path.Combine(diOrders.FullName, "Archive/" & OrderFile.Name & Date.Now.ToString("MMddyyyyhhmmss")))
+                                OrderFile.MoveTo(IO.Path.Combine(diOrders.FullName, "Archive/" & OrderFile.Name & Date.Now.ToString("MMddyyyyHHmmss")))
                             End If
                         Catch ex As Exception
                             If OrderFile.Exists Then
@@ -258,7 +258,7 @@ Partial Public Class LockdownService
                     ' A GUID is added so two bond exports in the same minute get different file
                     ' names.
                     _XMLBondExport.FileName = IO.Path.Combine(Globals.GlobalSettings.UserOptions.XMLBondExportFolder, _
-                        "Bonds_" & Date.Now.ToString("yyyy_MM_dd_hh_mm") & "_" & Guid.NewGuid.ToString("N") & ".xml")
+                        "Bonds_" & Date.Now.ToString("yyyy_MM_dd_HH_mm") & "_" & Guid.NewGuid.ToString("N") & ".xml")
                     Dim blnExported As Object = _XMLBondExport.Export
                     If MinuteCounter < 10 And blnExported Then
                         'We should be exporting the resident information once every 10 minutes, not every 1 minute
@@ -350,7 +350,7 @@ Partial Public Class LockdownService
                 ' an error leaves it and every later file for the next run.
                 For Each fi As IO.FileInfo In diSend.GetFiles
                     ftp.SendFile(fi.FullName)
-                    fi.MoveTo(IO.Path.Combine(diArchive.FullName, fi.Name & "." & Date.Now.ToString("MMddyyyyhhmmss")))
+                    fi.MoveTo(IO.Path.Combine(diArchive.FullName, fi.Name & "." & Date.Now.ToString("MMddyyyyHHmmss")))
                 Next
             End If
         Catch ex As Exception

@@ -347,7 +347,7 @@ Partial Public Class LockdownService
                 ' The export file is named after the RSA-encrypted key and IV plus ".csv", so the
                 ' key needed to read the file travels in its name.
                 keyString = RSAEncryptTripleDESKeyIV(keyString, GlobalSettings.UserOptions.LockdownTransferDepositInfoAsymmetricKey) & ".csv"
-                export.FileName = "DepositExport_" & Date.UtcNow.ToString("MMddyyyyhhmmss") & ".csv"
+                export.FileName = "DepositExport_" & Date.UtcNow.ToString("MMddyyyyHHmmss") & ".csv"
                 export.RemoteTrans = tl
                 Using outputFS As New FileStream(IO.Path.Combine(exportPath.FullName, keyString), IO.FileMode.Create, IO.FileAccess.Write)
                     export.Export(keyIV).WriteTo(outputFS)

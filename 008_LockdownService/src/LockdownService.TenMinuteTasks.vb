@@ -63,7 +63,7 @@ Partial Public Class LockdownService
 
                 AllResidents.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident)
 
-                CalbemexResidentExport.Export(AllResidents, Nothing, clCalbemexExport.ExportType.Complete, DateTime.Now.ToString("MMddyyhhmmss") & ".csv")
+                CalbemexResidentExport.Export(AllResidents, Nothing, clCalbemexExport.ExportType.Complete, DateTime.Now.ToString("MMddyyHHmmss") & ".csv")
                 Globals.GlobalSettings.UserOptions.LastCalbemexExport() = DateTime.Now
             Catch ex As Exception
                 EventLogEntry("Calbemex export error: " & ex.ToString(), EventLogType.Error)
@@ -150,7 +150,7 @@ Partial Public Class LockdownService
 
                 AllResidents.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident)
                 CalbemexRosterExport.FirstCallFreeFieldPresent = Globals.GlobalSettings.UserOptions.CalbemexRosterExportFirstCallFree
-                CalbemexRosterExport._NameOfFile = Path.Combine(Directory, "complete" & DateTime.Now.ToString("MMddyyyyhhmmss") & ".txt")
+                CalbemexRosterExport._NameOfFile = Path.Combine(Directory, "complete" & DateTime.Now.ToString("MMddyyyyHHmmss") & ".txt")
                 CalbemexRosterExport.Export(Nothing, AllResidents, CalbemexDebitSCPInterface.ExportTypes.Roster)
 
                 Globals.GlobalSettings.UserOptions.CalbemexRosterLastExport = DateTime.Now
@@ -180,7 +180,7 @@ Partial Public Class LockdownService
 
                 AllResidents.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident)
                 CalbemexResidentExport.FirstCallFreeFieldPresent = Globals.GlobalSettings.UserOptions.CalbemexSCPFirstCallFree
-                CalbemexResidentExport._NameOfFile = Path.Combine(Directory, "complete" & DateTime.Now.ToString("MMddyyyyhhmmss") & ".txt")
+                CalbemexResidentExport._NameOfFile = Path.Combine(Directory, "complete" & DateTime.Now.ToString("MMddyyyyHHmmss") & ".txt")
                 CalbemexResidentExport.Export(Nothing, AllResidents)
                 Globals.GlobalSettings.UserOptions.LastCalbemexDebitExport() = DateTime.Now
             Catch ex As Exception
@@ -348,7 +348,7 @@ Partial Public Class LockdownService
                                     ' becomes "dep.txt" followed by 14 digits, so archived
                                     ' files no longer match *.txt. The Archive folder is a
                                     ' subfolder, which GetFiles on the parent does not search.
-                                    DepositsFile.MoveTo(Path.Combine(WesternUniondirDeposits.FullName, "Archive/" & DepositsFile.Name & Date.Now.ToString("MMddyyyyhhmmss")))
+                                    DepositsFile.MoveTo(Path.Combine(WesternUniondirDeposits.FullName, "Archive/" & DepositsFile.Name & Date.Now.ToString("MMddyyyyHHmmss")))
                                 End If
                             Catch ex As Exception
                                 If DepositsFile.Exists Then
@@ -390,7 +390,7 @@ Partial Public Class LockdownService
                                         IO.Directory.CreateDirectory(Path.Combine(WesternUniondirDeposits.FullName, "Archive"))
                                     End If
 
-                                    DepositsFile.MoveTo(Path.Combine(WesternUniondirDeposits.FullName, "Archive/" & DepositsFile.Name & Date.Now.ToString("MMddyyyyhhmmss")))
+                                    DepositsFile.MoveTo(Path.Combine(WesternUniondirDeposits.FullName, "Archive/" & DepositsFile.Name & Date.Now.ToString("MMddyyyyHHmmss")))
                                 End If
                             Catch ex As Exception
                                 If DepositsFile.Exists Then
@@ -441,7 +441,7 @@ Partial Public Class LockdownService
                             Directory.CreateDirectory(Path.Combine(Depositsdir.FullName, "Archive"))
                         End If
 
-                        Deposits.MoveTo(Path.Combine(Depositsdir.FullName, "Archive/" & Deposits.Name & Date.Now.ToString("MMddyyyyhhmmss")))
+                        Deposits.MoveTo(Path.Combine(Depositsdir.FullName, "Archive/" & Deposits.Name & Date.Now.ToString("MMddyyyyHHmmss")))
                     End If
                 Catch ex As Exception
                     If Deposits.Exists Then
@@ -485,7 +485,7 @@ Partial Public Class LockdownService
                         If Not Directory.Exists(Path.Combine(dirACH.FullName, "Archive")) Then
                             Directory.CreateDirectory(Path.Combine(dirACH.FullName, "Archive"))
                         End If
-                        If file.Exists Then file.MoveTo(Path.Combine(dirACH.FullName, "Archive/" & file.Name & DateNow.ToString("MMddyyyyhhmmss")))
+                        If file.Exists Then file.MoveTo(Path.Combine(dirACH.FullName, "Archive/" & file.Name & DateNow.ToString("MMddyyyyHHmmss")))
                         Globals.GlobalSettings.Database.CommitTransaction()
                     Catch ex As Exception
                         ' The rollback comes first so that nothing from a failed file stays in
@@ -658,7 +658,7 @@ Partial Public Class LockdownService
 
                             ' Archived names get the timestamp after the extension, so they
                             ' cannot match *.txt again.
-                            Billing.MoveTo(Path.Combine(Billingdir.FullName, "Archive/" & Billing.Name & Date.Now.ToString("MMddyyyyhhmmss")))
+                            Billing.MoveTo(Path.Combine(Billingdir.FullName, "Archive/" & Billing.Name & Date.Now.ToString("MMddyyyyHHmmss")))
                         End If
                     Catch ex As Exception
                         If Billing.Exists Then

@@ -210,9 +210,9 @@ Partial Public Class LockdownService
 
                                             ' The archive name is the original name plus a dot and
                                             ' a 14-digit suffix: month, day, four-digit year,
-                                            ' 12-hour hour, minutes and seconds, with no
+                                            ' 24-hour hour, minutes and seconds, with no
                                             ' separators.
-                                            FiFile.MoveTo(Path.Combine(Globals.GlobalSettings.StationConfig.SiteFolder, "Archive", FiFile.Name) & "." & Date.Now.ToString("MMddyyyyhhmmss"))
+                                            FiFile.MoveTo(Path.Combine(Globals.GlobalSettings.StationConfig.SiteFolder, "Archive", FiFile.Name) & "." & Date.Now.ToString("MMddyyyyHHmmss"))
                                             EventLogEntry("Inventory Imported.", EventLogType.SuccessAudit)
 
                                             Globals.GlobalSettings.UserOptions.UnionLastInventoryImport = DateNow()
@@ -249,7 +249,7 @@ Partial Public Class LockdownService
                                                     ' The timestamp is appended straight after the file
                                                     ' name with no dot. For example, x.csv becomes x.csv
                                                     ' followed by 14 digits.
-                                                    fiFile.MoveTo(Path.Combine(di.FullName, "Archive/" & fiFile.Name) & Date.Now.ToString("MMddyyyyhhmmss"))
+                                                    fiFile.MoveTo(Path.Combine(di.FullName, "Archive/" & fiFile.Name) & Date.Now.ToString("MMddyyyyHHmmss"))
                                                 End If
                                             Catch ex As Exception
                                                 Try
@@ -257,7 +257,7 @@ Partial Public Class LockdownService
                                                         If Directory.Exists(Path.Combine(di.FullName, "Failures")) = False Then
                                                             Directory.CreateDirectory(Path.Combine(di.FullName, "Failures"))
                                                         End If
-                                                        fiFile.MoveTo(Path.Combine(di.FullName, "Failures/" & fiFile.Name) & Date.Now.ToString("MMddyyyyhhmmss"))
+                                                        fiFile.MoveTo(Path.Combine(di.FullName, "Failures/" & fiFile.Name) & Date.Now.ToString("MMddyyyyHHmmss"))
                                                     End If
                                                 Catch
 
@@ -296,7 +296,7 @@ Partial Public Class LockdownService
                                                     If Directory.Exists(Path.Combine(di.FullName, "Archive")) = False Then
                                                         Directory.CreateDirectory(Path.Combine(di.FullName, "Archive"))
                                                     End If
-                                                    fiFile.MoveTo(Path.Combine(di.FullName, "Archive/" & fiFile.Name) & Date.Now.ToString("MMddyyyyhhmmss"))
+                                                    fiFile.MoveTo(Path.Combine(di.FullName, "Archive/" & fiFile.Name) & Date.Now.ToString("MMddyyyyHHmmss"))
                                                 End If
 
                                             Catch ex As Exception
@@ -305,7 +305,7 @@ Partial Public Class LockdownService
                                                         If Directory.Exists(Path.Combine(di.FullName, "Failures")) = False Then
                                                             Directory.CreateDirectory(Path.Combine(di.FullName, "Failures"))
                                                         End If
-                                                        fiFile.MoveTo(Path.Combine(di.FullName, "Failures/" & fiFile.Name) & Date.Now.ToString("MMddyyyyhhmmss"))
+                                                        fiFile.MoveTo(Path.Combine(di.FullName, "Failures/" & fiFile.Name) & Date.Now.ToString("MMddyyyyHHmmss"))
                                                     End If
                                                 Catch
 
@@ -344,7 +344,7 @@ Partial Public Class LockdownService
                                                         If Directory.Exists(Path.Combine(di.FullName, "Archive")) = False Then
                                                             Directory.CreateDirectory(Path.Combine(di.FullName, "Archive"))
                                                         End If
-                                                        fiFile.MoveTo(Path.Combine(di.FullName, "Archive/" & fiFile.Name) & Date.Now.ToString("MMddyyyyhhmmss"))
+                                                        fiFile.MoveTo(Path.Combine(di.FullName, "Archive/" & fiFile.Name) & Date.Now.ToString("MMddyyyyHHmmss"))
                                                     End If
 
                                                 Catch ex As Exception
@@ -353,7 +353,7 @@ Partial Public Class LockdownService
                                                             If Directory.Exists(Path.Combine(di.FullName, "Failures")) = False Then
                                                                 Directory.CreateDirectory(Path.Combine(di.FullName, "Failures"))
                                                             End If
-                                                            fiFile.MoveTo(Path.Combine(di.FullName, "Failures/" & fiFile.Name) & Date.Now.ToString("MMddyyyyhhmmss"))
+                                                            fiFile.MoveTo(Path.Combine(di.FullName, "Failures/" & fiFile.Name) & Date.Now.ToString("MMddyyyyHHmmss"))
                                                         End If
                                                     Catch
 
@@ -397,8 +397,8 @@ Partial Public Class LockdownService
                                                     If fiFile.Exists = True Then
                                                         Dim aid As New IO.DirectoryInfo(System.IO.Path.Combine(Globals.GlobalSettings.UserOptions.ImportFolder, "Archive"))
                                                         If aid.Exists = False Then aid.Create()
-                                                        ' This archive suffix has a 24-hour hour field, while the
-                                                        ' Failures suffix below uses a 12-hour one.
+                                                        ' This archive suffix has a 24-hour hour field, as the
+                                                        ' Failures suffix below has.
                                                         fiFile.MoveTo(System.IO.Path.Combine(aid.FullName, fiFile.Name & Date.Now.ToString("MMddyyyyHHmmss")))
                                                     End If
                                                 Catch ex As Exception
@@ -410,7 +410,7 @@ Partial Public Class LockdownService
                                                             ' CopyTo with overwrite True followed by Delete
                                                             ' replaces any existing Failures file of the same
                                                             ' name, instead of failing the way MoveTo would.
-                                                            fiFile.CopyTo(Path.Combine(di.FullName, "Failures/" & fiFile.Name) & Date.Now.ToString("MMddyyyyhhmmss"), True)
+                                                            fiFile.CopyTo(Path.Combine(di.FullName, "Failures/" & fiFile.Name) & Date.Now.ToString("MMddyyyyHHmmss"), True)
                                                             fiFile.Delete()
                                                         End If
                                                     Catch ex2 As Exception
@@ -457,7 +457,7 @@ Partial Public Class LockdownService
                                                             If Directory.Exists(Path.Combine(di.FullName, "Failures")) = False Then
                                                                 Directory.CreateDirectory(Path.Combine(di.FullName, "Failures"))
                                                             End If
-                                                            fiFile.CopyTo(Path.Combine(di.FullName, "Failures/" & fiFile.Name) & Date.Now.ToString("MMddyyyyhhmmss"), True)
+                                                            fiFile.CopyTo(Path.Combine(di.FullName, "Failures/" & fiFile.Name) & Date.Now.ToString("MMddyyyyHHmmss"), True)
                                                             fiFile.Delete()
                                                         End If
                                                     Catch ex2 As Exception
@@ -502,7 +502,7 @@ Partial Public Class LockdownService
                                                             If Directory.Exists(Path.Combine(di.FullName, "Failures")) = False Then
                                                                 Directory.CreateDirectory(Path.Combine(di.FullName, "Failures"))
                                                             End If
-                                                            fiFile.CopyTo(Path.Combine(di.FullName, "Failures/" & fiFile.Name) & Date.Now.ToString("MMddyyyyhhmmss"), True)
+                                                            fiFile.CopyTo(Path.Combine(di.FullName, "Failures/" & fiFile.Name) & Date.Now.ToString("MMddyyyyHHmmss"), True)
                                                             fiFile.Delete()
                                                         End If
                                                     Catch ex2 As Exception
@@ -574,7 +574,7 @@ Partial Public Class LockdownService
                                                     If Directory.Exists(Path.Combine(di.FullName, "Archive")) = False Then
                                                         Directory.CreateDirectory(Path.Combine(di.FullName, "Archive"))
                                                     End If
-                                                    fiFile.MoveTo(Path.Combine(di.FullName, "Archive/" & fiFile.Name) & Date.Now.ToString("MMddyyyyhhmmss"))
+                                                    fiFile.MoveTo(Path.Combine(di.FullName, "Archive/" & fiFile.Name) & Date.Now.ToString("MMddyyyyHHmmss"))
                                                 End If
                                             Catch ex As Exception
                                                 If fiFile.Exists Then
@@ -655,7 +655,7 @@ Partial Public Class LockdownService
                                                     ' The failure name keeps the original extension and
                                                     ' puts the timestamp before it, as
                                                     ' name_yyyy_MM_dd_hh_mm_ss.ext.
-                                                    fiFile.MoveTo(Path.Combine(di.FullName, "Failures/" & Path.GetFileNameWithoutExtension(fiFile.Name) & "_" & Date.Now.ToString("yyyy_MM_dd_hh_mm_ss") & fiFile.Extension))
+                                                    fiFile.MoveTo(Path.Combine(di.FullName, "Failures/" & Path.GetFileNameWithoutExtension(fiFile.Name) & "_" & Date.Now.ToString("yyyy_MM_dd_HH_mm_ss") & fiFile.Extension))
                                                 End If
                                                 EventLogEntry("Police Central Interface Error in file " & fiFile.FullName & vbNewLine & ex.Message, EventLogType.Error)
                                             End Try
@@ -683,16 +683,16 @@ Partial Public Class LockdownService
                                                     If Directory.Exists(Globals.GlobalSettings.UserOptions.ChargeImportFolder) = False Then
                                                         Directory.CreateDirectory(Globals.GlobalSettings.UserOptions.ChargeImportFolder)
                                                     End If
-                                                    ' The moved name is name_MMddyyyyhhmmss.ext, so the
+                                                    ' The moved name is name_MMddyyyyHHmmss.ext, so the
                                                     ' extension is kept for whatever charge reader scans
                                                     ' that folder.
-                                                    fiFile.MoveTo(Path.Combine(Globals.GlobalSettings.UserOptions.ChargeImportFolder, Path.GetFileNameWithoutExtension(fiFile.FullName) & "_" & DateNow.ToString("MMddyyyyhhmmss") & fiFile.Extension))
+                                                    fiFile.MoveTo(Path.Combine(Globals.GlobalSettings.UserOptions.ChargeImportFolder, Path.GetFileNameWithoutExtension(fiFile.FullName) & "_" & DateNow.ToString("MMddyyyyHHmmss") & fiFile.Extension))
                                                 Else
 
                                                     If Directory.Exists(Path.Combine(di.FullName, "Archive")) = False Then
                                                         Directory.CreateDirectory(Path.Combine(di.FullName, "Archive"))
                                                     End If
-                                                    fiFile.MoveTo(Path.Combine(Path.Combine(di.FullName, "Archive"), fiFile.Name & "." & DateNow.ToString("MMddyyyyhhmmss")))
+                                                    fiFile.MoveTo(Path.Combine(Path.Combine(di.FullName, "Archive"), fiFile.Name & "." & DateNow.ToString("MMddyyyyHHmmss")))
                                                 End If
                                             Catch ex As Exception
                                                 Try
@@ -700,7 +700,7 @@ Partial Public Class LockdownService
                                                         If Directory.Exists(Path.Combine(di.FullName, "Failures")) = False Then
                                                             Directory.CreateDirectory(Path.Combine(di.FullName, "Failures"))
                                                         End If
-                                                        fiFile.MoveTo(Path.Combine(Path.Combine(di.FullName, "Failures"), fiFile.Name & "." & DateNow.ToString("MMddyyyyhhmmss")))
+                                                        fiFile.MoveTo(Path.Combine(Path.Combine(di.FullName, "Failures"), fiFile.Name & "." & DateNow.ToString("MMddyyyyHHmmss")))
                                                     End If
                                                 Catch
                                                 End Try
@@ -731,14 +731,14 @@ Partial Public Class LockdownService
                                                 ' Fenmenix archives unconditionally after Import
                                                 ' returns. If this move throws, the file is handled
                                                 ' like a failed import.
-                                                fiFile.MoveTo(Path.Combine(Path.Combine(di.FullName, "Archive"), fiFile.Name & "." & DateNow.ToString("MMddyyyyhhmmss")))
+                                                fiFile.MoveTo(Path.Combine(Path.Combine(di.FullName, "Archive"), fiFile.Name & "." & DateNow.ToString("MMddyyyyHHmmss")))
                                             Catch ex As Exception
                                                 Try
                                                     If fiFile.Exists Then
                                                         If Directory.Exists(Path.Combine(di.FullName, "Failures")) = False Then
                                                             Directory.CreateDirectory(Path.Combine(di.FullName, "Failures"))
                                                         End If
-                                                        fiFile.MoveTo(Path.Combine(Path.Combine(di.FullName, "Failures"), fiFile.Name & "." & DateNow.ToString("MMddyyyyhhmmss")))
+                                                        fiFile.MoveTo(Path.Combine(Path.Combine(di.FullName, "Failures"), fiFile.Name & "." & DateNow.ToString("MMddyyyyHHmmss")))
                                                     End If
                                                 Catch
                                                 End Try

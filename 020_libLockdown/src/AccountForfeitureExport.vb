@@ -135,9 +135,9 @@ Public Class AccountForfeitureExport
             For Each ExistFile In ExportFiles
                 If ExistFile.Exists Then
                     If Directory.Exists(Path.Combine(ExportDir.FullName, "Archive")) = False Then Directory.CreateDirectory(Path.Combine(ExportDir.FullName, "Archive"))
-                    ' The timestamp is appended after ".txt" as MMddyyyyhhmmss. hh is the 12-hour
-                    ' clock, with no AM/PM marker.
-                    ExistFile.MoveTo(Path.Combine(ExportDir.FullName, "Archive\" & ExistFile.Name & DateTime.Now.ToString("MMddyyyyhhmmss")))
+                    ' The timestamp is appended after ".txt" as MMddyyyyHHmmss. HH is the 24-hour
+                    ' clock.
+                    ExistFile.MoveTo(Path.Combine(ExportDir.FullName, "Archive\" & ExistFile.Name & DateTime.Now.ToString("MMddyyyyHHmmss")))
                 End If
             Next
             ' Reports

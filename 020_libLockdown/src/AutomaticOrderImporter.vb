@@ -27,7 +27,7 @@ Public Class AutomaticOrderImporter
                 End Try
                 Dim TargetFolder As String = IO.Path.Combine(Folder.FullName, Target)
                 IO.Directory.CreateDirectory(TargetFolder)
-                OrderFile.MoveTo(IO.Path.Combine(TargetFolder, OrderFile.Name & "." & Date.Now.ToString("MMddyyyyhhmmss")))
+                OrderFile.MoveTo(IO.Path.Combine(TargetFolder, OrderFile.Name & "." & Date.Now.ToString("MMddyyyyHHmmss")))
             Next
         Next
         Return Warnings.ToString

@@ -79,7 +79,7 @@ Public Class BondingImport
                                 ' MoveTo does not overwrite. If the target exists, the
                                 ' exception is swallowed and the file stays in the import
                                 ' folder to be picked up on the next run.
-                                file.MoveTo(IO.Path.Combine(importdir.FullName, "Failures/" & file.Name & System.DateTime.Now.ToString("MMddyyyyhhmmss")))
+                                file.MoveTo(IO.Path.Combine(importdir.FullName, "Failures/" & file.Name & System.DateTime.Now.ToString("MMddyyyyHHmmss")))
                             End If
                         Catch
                         End Try

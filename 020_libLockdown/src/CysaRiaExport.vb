@@ -7,7 +7,7 @@ Public Class CysaRiaExport
 
     Public Sub BeforeExport()
 
-        _FileName = IO.Path.Combine(Globals.GlobalSettings.UserOptions.ICSEnforcerExportPath, Date.Now.ToString("MMddyyyyhhmmssfff") & ".txt")
+        _FileName = IO.Path.Combine(Globals.GlobalSettings.UserOptions.ICSEnforcerExportPath, Date.Now.ToString("MMddyyyyHHmmssfff") & ".txt")
 
     End Sub
 

@@ -579,12 +579,12 @@ Public Class CysariaXML
     End Enum
     Sub BeforeExport(ByVal Resident As FinancialEntity)
 
-        ' The name is the resident ID plus month, day, four-digit year, 12-hour hour, minute,
+        ' The name is the resident ID plus month, day, four-digit year, 24-hour hour, minute,
         ' second and millisecond. If that name already exists, a "1" is added before ".xml".
-        If Not System.IO.File.Exists(System.IO.Path.Combine(Globals.GlobalSettings.UserOptions.ICSEnforcerExportPath(), Resident.ResidentIDString & DateTime.Now.ToString("MMddyyyyhhmmssfff") & ".xml")) Then
-            _FileName = IO.Path.Combine(Globals.GlobalSettings.UserOptions.ICSEnforcerExportPath(), Resident.ResidentIDString & DateTime.Now.ToString("MMddyyyyhhmmssfff") & ".xml")
+        If Not System.IO.File.Exists(System.IO.Path.Combine(Globals.GlobalSettings.UserOptions.ICSEnforcerExportPath(), Resident.ResidentIDString & DateTime.Now.ToString("MMddyyyyHHmmssfff") & ".xml")) Then
+            _FileName = IO.Path.Combine(Globals.GlobalSettings.UserOptions.ICSEnforcerExportPath(), Resident.ResidentIDString & DateTime.Now.ToString("MMddyyyyHHmmssfff") & ".xml")
         Else
-            _FileName = IO.Path.Combine(Globals.GlobalSettings.UserOptions.ICSEnforcerExportPath(), Resident.ResidentIDString & DateTime.Now.ToString("MMddyyyyhhmmssfff") & "1.xml")
+            _FileName = IO.Path.Combine(Globals.GlobalSettings.UserOptions.ICSEnforcerExportPath(), Resident.ResidentIDString & DateTime.Now.ToString("MMddyyyyHHmmssfff") & "1.xml")
         End If
 
 

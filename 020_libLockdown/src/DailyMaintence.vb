@@ -151,7 +151,7 @@ Public Class DailyMaintence
 
                 rl.dbfind(RestrictionList.DBFindEnum.ByID, GlobalSettings.UserOptions.PayMyJailerResidentRestrictionID)
                 ' The millisecond timestamp keeps file names from repeating between exports.
-                fn = "PMJ_" & DateTime.Now.ToString("MMddyyyyhhmmssfff") & ".csv"
+                fn = "PMJ_" & DateTime.Now.ToString("MMddyyyyHHmmssfff") & ".csv"
 
                 fel.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, GlobalSettings.UserOptions.DebtCollectionFundID)
                 sAcctNum = fel(0).LedgerReference
@@ -739,8 +739,8 @@ Public Class DailyMaintence
                 Dim SYMERIAExport As New GTLVACIExport
                 ResidentList.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident)
                 ' The file name is the site number, a timestamp to the second, and "_REQ.txt".
-                ' Example: site 42 gives 42_ followed by MMddyyhhmmss and _REQ.txt.
-                SYMERIAExport.Export(ResidentList, GlobalSettings.UserOptions.GTLVACIDebitInterfaceSiteNumber & "_" & DateTime.Now.ToString("MMddyyhhmmss") & "_REQ.txt")
+                ' Example: site 42 gives 42_ followed by MMddyyHHmmss and _REQ.txt.
+                SYMERIAExport.Export(ResidentList, GlobalSettings.UserOptions.GTLVACIDebitInterfaceSiteNumber & "_" & DateTime.Now.ToString("MMddyyHHmmss") & "_REQ.txt")
             End If
         Catch ex As Exception
             Results &= String.Format("GTLVACIExport: {0}", ex.Message) & vbNewLine

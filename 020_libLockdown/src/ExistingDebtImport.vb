@@ -70,8 +70,8 @@ Public Class ExistingDebtImport
         Combo.PrimaryEntityID = _OWeToFund.EntityID
         ' Every bill and credit made by this import is attached to this one combo transaction.
         Combo.DBNew()
-        _LowerDebtsFileName = System.IO.Path.Combine(GlobalSettings.StationConfig.SharedFolder, "LowerDebtAmounts" & Date.Now.ToString("MMddyyyyhhmmss") & ".txt")
-        _HigherDebtsFileName = System.IO.Path.Combine(GlobalSettings.StationConfig.SharedFolder, "HigherDebtAmounts" & Date.Now.ToString("MMddyyyyhhmmss") & ".txt")
+        _LowerDebtsFileName = System.IO.Path.Combine(GlobalSettings.StationConfig.SharedFolder, "LowerDebtAmounts" & Date.Now.ToString("MMddyyyyHHmmss") & ".txt")
+        _HigherDebtsFileName = System.IO.Path.Combine(GlobalSettings.StationConfig.SharedFolder, "HigherDebtAmounts" & Date.Now.ToString("MMddyyyyHHmmss") & ".txt")
 
     End Function
     Protected Overrides Function AfterImport() As String

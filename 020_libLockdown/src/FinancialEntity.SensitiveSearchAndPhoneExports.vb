@@ -412,9 +412,9 @@ Partial Public Class FinancialEntity
             If Me.IsActive Then
                 ' Active residents are sent as a book-in and inactive ones as a release. Each
                 ' file is named by a timestamp.
-                Export.Export(Nothing, Me, clCalbemexExport.ExportType.Bookin, Date.Now.ToString("MMddyyhhmmss") & ".csv")
+                Export.Export(Nothing, Me, clCalbemexExport.ExportType.Bookin, Date.Now.ToString("MMddyyHHmmss") & ".csv")
             ElseIf Me.IsActive = False Then
-                Export.Export(Nothing, Me, clCalbemexExport.ExportType.Release, Date.Now.ToString("MMddyyhhmmss") & ".csv")
+                Export.Export(Nothing, Me, clCalbemexExport.ExportType.Release, Date.Now.ToString("MMddyyHHmmss") & ".csv")
             End If
 
         End If
@@ -443,13 +443,13 @@ Partial Public Class FinancialEntity
                 baseDir = IO.Path.Combine(GlobalSettings.UserOptions.ICSEnforcerExportPath, "booked")
                 ' The file name is the folder name, then the resident ID, then a timestamp, so
                 ' each save writes a separate file.
-                Export._NameOfFile = IO.Path.Combine(baseDir, "booked" & Me.ResidentIDString & Date.Now.ToString("MMddyyyyhhmmss") & ".txt")
+                Export._NameOfFile = IO.Path.Combine(baseDir, "booked" & Me.ResidentIDString & Date.Now.ToString("MMddyyyyHHmmss") & ".txt")
                 Export.FirstCallFreeFieldPresent = GlobalSettings.UserOptions.CalbemexSCPFirstCallFree
 
             ElseIf Me.IsActive = False Then
 
                 baseDir = IO.Path.Combine(GlobalSettings.UserOptions.ICSEnforcerExportPath, "released")
-                Export._NameOfFile = IO.Path.Combine(baseDir, "released" & Me.ResidentIDString & Date.Now.ToString("MMddyyyyhhmmss") & ".txt")
+                Export._NameOfFile = IO.Path.Combine(baseDir, "released" & Me.ResidentIDString & Date.Now.ToString("MMddyyyyHHmmss") & ".txt")
 
             End If
 
@@ -764,20 +764,20 @@ Partial Public Class FinancialEntity
 
             ' The file name carries a timestamp to the second. If a file for that second
             ' already exists, the next second is tried, and so on, until the name is unused.
-            Do While IO.File.Exists(IO.Path.Combine(GlobalSettings.UserOptions.ICSKioskInterfacePath, "Residents", GlobalSettings.UserOptions.ICSAgencyID & "_inmate_" & Date.Now.AddSeconds(SecondsAdd).ToString("yyyyMMddhhmmss") & ".xml"))
+            Do While IO.File.Exists(IO.Path.Combine(GlobalSettings.UserOptions.ICSKioskInterfacePath, "Residents", GlobalSettings.UserOptions.ICSAgencyID & "_inmate_" & Date.Now.AddSeconds(SecondsAdd).ToString("yyyyMMddHHmmss") & ".xml"))
                 SecondsAdd += 1
             Loop
 
-            MyExporter.FileName = IO.Path.Combine(GlobalSettings.UserOptions.ICSKioskInterfacePath, "Residents", GlobalSettings.UserOptions.ICSAgencyID & "_inmate_" & Date.Now.AddSeconds(SecondsAdd).ToString("yyyyMMddhhmmss") & ".xml")
+            MyExporter.FileName = IO.Path.Combine(GlobalSettings.UserOptions.ICSKioskInterfacePath, "Residents", GlobalSettings.UserOptions.ICSAgencyID & "_inmate_" & Date.Now.AddSeconds(SecondsAdd).ToString("yyyyMMddHHmmss") & ".xml")
             ' The shared document name keeps the literal "[ICSKioskInterfacePath]" token
             ' instead of the resolved folder.
-            MyExporter.SharedDocumentFileName = IO.Path.Combine("[ICSKioskInterfacePath]", "Residents", GlobalSettings.UserOptions.ICSAgencyID & "_inmate_" & Date.Now.AddSeconds(SecondsAdd).ToString("yyyyMMddhhmmss") & ".xml")
+            MyExporter.SharedDocumentFileName = IO.Path.Combine("[ICSKioskInterfacePath]", "Residents", GlobalSettings.UserOptions.ICSAgencyID & "_inmate_" & Date.Now.AddSeconds(SecondsAdd).ToString("yyyyMMddHHmmss") & ".xml")
 
             ' SecondsAdd keeps moving forward while a pending export document already has this
             ' placeholder name.
             Do While SharedDocument.GetDataByNameAndType(MyExporter.SharedDocumentFileName, SharedDocument.FileTypes.PendingExport) IsNot Nothing
                 SecondsAdd += 1
-                MyExporter.SharedDocumentFileName = IO.Path.Combine("[ICSKioskInterfacePath]", "Residents", GlobalSettings.UserOptions.ICSAgencyID & "_inmate_" & Date.Now.AddSeconds(SecondsAdd).ToString("yyyyMMddhhmmss") & ".xml")
+                MyExporter.SharedDocumentFileName = IO.Path.Combine("[ICSKioskInterfacePath]", "Residents", GlobalSettings.UserOptions.ICSAgencyID & "_inmate_" & Date.Now.AddSeconds(SecondsAdd).ToString("yyyyMMddHHmmss") & ".xml")
             Loop
             MyExporter.Export()
 

@@ -47,10 +47,10 @@ Public Class ICSEnforcerIO
         Dim Residents As New FinancialEntityList
         If FullExport Then
             Residents.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident)
-            _FileName = Path.Combine(GlobalSettings.UserOptions.ICSEnforcerExportPath(""), "complete" & Date.Now.ToString("MMddyyyyhhmmssfff") & ".txt")
+            _FileName = Path.Combine(GlobalSettings.UserOptions.ICSEnforcerExportPath(""), "complete" & Date.Now.ToString("MMddyyyyHHmmssfff") & ".txt")
         Else
             Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, EntityID)
-            _FileName = Path.Combine(GlobalSettings.UserOptions.ICSEnforcerExportPath(""), Date.Now.ToString("MMddyyyyhhmmssfff") & ".txt")
+            _FileName = Path.Combine(GlobalSettings.UserOptions.ICSEnforcerExportPath(""), Date.Now.ToString("MMddyyyyHHmmssfff") & ".txt")
         End If
         If Residents.Count = 0 Then Exit Sub
         For Each Resident As FinancialEntity In Residents

@@ -375,7 +375,7 @@ Public Class LockdownTransferWrapper
                     mstream.Position = 0
                     Using reader As New System.IO.StreamReader(mstream, System.Text.Encoding.UTF8, True, 1024, True)
                         Dim trace As New System.Diagnostics.StackTrace()
-                        IO.File.WriteAllText(IO.Path.Combine(IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location), trace.GetFrame(1).GetMethod().Name & Date.Now.ToString("MMddyyyyhhmmssfff") & ".txt"), reader.ReadToEnd)
+                        IO.File.WriteAllText(IO.Path.Combine(IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location), trace.GetFrame(1).GetMethod().Name & Date.Now.ToString("MMddyyyyHHmmssfff") & ".txt"), reader.ReadToEnd)
                     End Using
                     mstream.Position = 0
                 End If

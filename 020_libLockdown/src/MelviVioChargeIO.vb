@@ -209,7 +209,7 @@ Public Class MelviVioChargeIO
             End If
         Else
             ' The ffff fraction keeps file names distinct within the same second.
-            exporter.FileName = IO.Path.Combine(GlobalSettings.UserOptions.ChargeExportFolder, "ResidentCharges" & DateNow.ToString("MMddyyyyhhmmssffff") & ".csv")
+            exporter.FileName = IO.Path.Combine(GlobalSettings.UserOptions.ChargeExportFolder, "ResidentCharges" & DateNow.ToString("MMddyyyyHHmmssffff") & ".csv")
             exporter.Export()
         End If
 

@@ -220,7 +220,7 @@ Public Class NorrofenBondingChargeInterface
                         EventLogEntry(Me.GetType(), "Error Uploading resident charges (Norrofen): " & res.Message, EventLogType.Error)
                     End If
                 Else
-                    ccx.FileName = System.IO.Path.Combine(GlobalSettings.UserOptions.ChargeExportFolder(""), "ResidentCharges" & DateNow.ToString("MMddyyyyhhmmssffff") & ".csv")
+                    ccx.FileName = System.IO.Path.Combine(GlobalSettings.UserOptions.ChargeExportFolder(""), "ResidentCharges" & DateNow.ToString("MMddyyyyHHmmssffff") & ".csv")
                     ccx.Export()
                 End If
 

@@ -63,7 +63,7 @@ Public Class PEGeneric
         End If
 
         ' With Archive set, an existing file is moved into an Archive subfolder with a
-        ' MMddyyyyhhmmss suffix (12-hour clock, no AM/PM). Otherwise an existing file is deleted
+        ' MMddyyyyHHmmss suffix (24-hour clock). Otherwise an existing file is deleted
         ' so the new file replaces it.
         If Archive Then
             If filepath.Exists Then
@@ -71,7 +71,7 @@ Public Class PEGeneric
                     Directory.CreateDirectory(Path.Combine(filePath.DirectoryName, "Archive"))
                 End If
 
-                filePath.MoveTo(Path.Combine(filePath.DirectoryName, "Archive\" & filepath.Name & Date.Now.ToString("MMddyyyyhhmmss")))
+                filePath.MoveTo(Path.Combine(filePath.DirectoryName, "Archive\" & filepath.Name & Date.Now.ToString("MMddyyyyHHmmss")))
             End If
         Else
             If filepath.Exists Then

@@ -222,8 +222,8 @@ Public Class PositivePayNationalExchange
 
     Public Function Export()
 
-        Me.FileName = IO.Path.Combine(GlobalSettings.UserOptions.PositivePayExportFolder(""), ("NatlExchPosPay_" & Date.Now.ToString("MMddyyyyhhmmss") & ".txt"))
-        Me.SharedDocumentFileName = IO.Path.Combine("[PositivePayExportFolder]", ("NatlExchPosPay_" & Date.Now.ToString("MMddyyyyhhmmss") & ".txt"))
+        Me.FileName = IO.Path.Combine(GlobalSettings.UserOptions.PositivePayExportFolder(""), ("NatlExchPosPay_" & Date.Now.ToString("MMddyyyyHHmmss") & ".txt"))
+        Me.SharedDocumentFileName = IO.Path.Combine("[PositivePayExportFolder]", ("NatlExchPosPay_" & Date.Now.ToString("MMddyyyyHHmmss") & ".txt"))
         ' An existing file of the same name is read back through ProcessImportLine, so its
         ' lines stay ahead of the new ones.
         If IO.File.Exists(Me.FileName) Then Me.Import(FileLockParameters.Lock)

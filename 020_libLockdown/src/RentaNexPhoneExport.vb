@@ -15,7 +15,7 @@ Public Class RentaNexPhoneExport
 	Public Sub BeforeExport()
 		' The file name is the current time down to milliseconds, so each single-resident export
 		' gets its own file.
-		_FileName = System.IO.Path.Combine(GlobalSettings.UserOptions.ICSEnforcerExportPath(), Date.Now.ToString("MMddyyyyhhmmssfff") & ".txt")
+		_FileName = System.IO.Path.Combine(GlobalSettings.UserOptions.ICSEnforcerExportPath(), Date.Now.ToString("MMddyyyyHHmmssfff") & ".txt")
 
 	End Sub
 
@@ -32,7 +32,7 @@ Public Class RentaNexPhoneExport
 		Dim Amount As Integer
 		SB.Append("ID;Purchase Amount;First Name;Last Name;Transaction ID" & vbNewLine)
 		Residnets.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Transaction.PrimaryEntityID)
-		_FileName = System.IO.Path.Combine(GlobalSettings.UserOptions.ICSEnforcerExportPath(), "DebitPurchase_" & Residnets.Item(0).ResidentIDString & "_" & DateNow.ToString("MMddyyyyhhmmssfff") & ".txt")
+		_FileName = System.IO.Path.Combine(GlobalSettings.UserOptions.ICSEnforcerExportPath(), "DebitPurchase_" & Residnets.Item(0).ResidentIDString & "_" & DateNow.ToString("MMddyyyyHHmmssfff") & ".txt")
 		' Pads the ID to four digits, so 7 becomes 0007. Longer IDs are kept whole.
 		SB.Append(Residnets.Item(0).ResidentIDString.PadLeft(4, "0") & ";")
 		Amount = Transaction.GetInterfacePhoneTimeAmount
@@ -52,7 +52,7 @@ Public Class RentaNexPhoneExport
 	End Function
 
 	Public Overloads Sub Export(Residents As FinancialEntityList)
-		_FileName = System.IO.Path.Combine(GlobalSettings.UserOptions.ICSEnforcerExportPath(), "complete" & Date.Now.ToString("MMddyyyyhhmmssfff") & ".txt")
+		_FileName = System.IO.Path.Combine(GlobalSettings.UserOptions.ICSEnforcerExportPath(), "complete" & Date.Now.ToString("MMddyyyyHHmmssfff") & ".txt")
 
 		For Each Resident In Residents
 			ExportResident(Resident)

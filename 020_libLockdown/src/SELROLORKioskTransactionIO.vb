@@ -249,7 +249,7 @@ Public Class SELROLORKioskTransactionIO
     End Function
     ''' <summary>
     ''' Writes one file per call holding only KioskTrans. The name is KioskTransaction, then the ID,
-    ''' then MMddyyyyhhmmss on a 12-hour clock with no AM/PM marker; ID 42 gives KioskTransaction42
+    ''' then MMddyyyyHHmmss on a 24-hour clock; ID 42 gives KioskTransaction42
     ''' followed by the timestamp. A failure to build the line or write the file is logged and
     ''' thrown to the caller.
     ''' </summary>
@@ -258,7 +258,7 @@ Public Class SELROLORKioskTransactionIO
 
         ' Creates the export folder on first use.
         If Not System.IO.Directory.Exists(GlobalSettings.UserOptions.SELROLORKioskTranFolder) Then System.IO.Directory.CreateDirectory(GlobalSettings.UserOptions.SELROLORKioskTranFolder)
-        FileName = Path.Combine(GlobalSettings.UserOptions.SELROLORKioskTranFolder, "KioskTransaction" & KioskTrans.KioskTransactionID.ToString & Date.Now.ToString("MMddyyyyhhmmss") & ".txt")
+        FileName = Path.Combine(GlobalSettings.UserOptions.SELROLORKioskTranFolder, "KioskTransaction" & KioskTrans.KioskTransactionID.ToString & Date.Now.ToString("MMddyyyyHHmmss") & ".txt")
 
         Try
 

@@ -118,8 +118,8 @@ Public Class SelvinixChargeIO
     End Sub
 
     ''' <summary>
-    ''' Web export is used when enabled; otherwise a CSV file is written. The file name uses hh, a
-    ''' 12-hour clock with no AM/PM marker, plus ffff ten-thousandths of a second.
+    ''' Web export is used when enabled; otherwise a CSV file is written. The file name uses HH, a
+    ''' 24-hour clock, plus ffff ten-thousandths of a second.
     ''' </summary>
     Protected Overrides Function AfterImport() As String
         Dim XMLFileInfo As New XMLResidentChargeExport
@@ -133,7 +133,7 @@ Public Class SelvinixChargeIO
             End If
 
         Else
-            XMLFileInfo.FileName = IO.Path.Combine(GlobalSettings.UserOptions.ChargeExportFolder, "ResidentCharges" & DateNow().ToString("MMddyyyyhhmmssffff") & ".csv")
+            XMLFileInfo.FileName = IO.Path.Combine(GlobalSettings.UserOptions.ChargeExportFolder, "ResidentCharges" & DateNow().ToString("MMddyyyyHHmmssffff") & ".csv")
             XMLFileInfo.Export()
         End If
 

@@ -90,7 +90,7 @@ Public Class SummitResidentPostingExport
 
             ' The file is written only after every row passes its length checks, so a bad row
             ' leaves no partial file.
-            Dim FileName As String = Path.Combine(GlobalSettings.UserOptions.PostingDetailExportFolder(""), PostingID & DateNow.ToString("yyyyMMddhhmmss") & ".txt")
+            Dim FileName As String = Path.Combine(GlobalSettings.UserOptions.PostingDetailExportFolder(""), PostingID & DateNow.ToString("yyyyMMddHHmmss") & ".txt")
             Using SW As New StreamWriter(FileName)
                 SW.Write(SB.ToString)
                 SW.Flush()

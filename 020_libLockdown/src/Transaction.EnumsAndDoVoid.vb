@@ -90,8 +90,8 @@ Partial Public Class Transaction
             If Globals.GlobalSettings.UserOptions.PayMyJailerOnlyNewDebts("") AndAlso Globals.GlobalSettings.UserOptions.DebtTransferExportEnabled("") AndAlso Globals.GlobalSettings.UserOptions.DebtExportFormat("") = 3 Then
                 Dim pmjExport As New PayMyJailerExport
                 ' The name is "PMJ_", then month, day, four-digit year, hour, minutes, seconds and
-                ' milliseconds, then ".csv". "hh" is a 12-hour hour with no AM/PM marker.
-                Dim fileName As String = "PMJ_" & DateTime.Now.ToString("MMddyyyyhhmmssfff") & ".csv"
+                ' milliseconds, then ".csv". "HH" is a 24-hour hour.
+                Dim fileName As String = "PMJ_" & DateTime.Now.ToString("MMddyyyyHHmmssfff") & ".csv"
                 Dim restrictions As New RestrictionList
                 Dim excludedEntities As New FinancialEntityList
                 Dim entities As New FinancialEntityList

@@ -1799,11 +1799,11 @@ Partial Public Class Form1
                             System.IO.Directory.CreateDirectory(Path.Combine(GlobalSettings.UserOptions.ICSKioskInterfacePath, "Residents"))
                         End If
 
-                        ' The file is named ICSAgencyID_inmate_yyyyMMddhhmmss.xml.
-                        ics.FileName = Path.Combine(Path.Combine(GlobalSettings.UserOptions.ICSKioskInterfacePath, "Residents"), GlobalSettings.UserOptions.ICSAgencyID & "_inmate_" & DateTime.Now.ToString("yyyyMMddhhmmss") & ".xml")
+                        ' The file is named ICSAgencyID_inmate_yyyyMMddHHmmss.xml.
+                        ics.FileName = Path.Combine(Path.Combine(GlobalSettings.UserOptions.ICSKioskInterfacePath, "Residents"), GlobalSettings.UserOptions.ICSAgencyID & "_inmate_" & DateTime.Now.ToString("yyyyMMddHHmmss") & ".xml")
                         ' The shared name uses the literal "[ICSKioskInterfacePath]" token in
                         ' place of the real folder.
-                        ics.SharedDocumentFileName = Path.Combine(Path.Combine("[ICSKioskInterfacePath]", "Residents"), GlobalSettings.UserOptions.ICSAgencyID & "_inmate_" & DateTime.Now.ToString("yyyyMMddhhmmss") & ".xml")
+                        ics.SharedDocumentFileName = Path.Combine(Path.Combine("[ICSKioskInterfacePath]", "Residents"), GlobalSettings.UserOptions.ICSAgencyID & "_inmate_" & DateTime.Now.ToString("yyyyMMddHHmmss") & ".xml")
                         resList.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident)
                         ics.Residents = resList
                         ics.Export()

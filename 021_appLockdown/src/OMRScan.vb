@@ -264,7 +264,7 @@ Public Class OMRScan
                 End If
                 ' Outfile is opened here but neither written nor closed in this class; whoever
                 ' handles the session events owns it.
-                Outfile = New IO.StreamWriter(Path.Combine(FolderPath, DateNow.ToString("yyyyMMddhhmmss") & ".sof"))
+                Outfile = New IO.StreamWriter(Path.Combine(FolderPath, DateNow.ToString("yyyyMMddHHmmss") & ".sof"))
             End If
             myScanMgr.SetKernelErrorMode(mode)
 

@@ -42,7 +42,7 @@ Partial Public Class frmAdminOptions
 				' The file name is the trimmed site code, then "_ARCHIVE_", then the time to the
 				' second, then ".bak". The restore step below reads the file back from this same
 				' name.
-				Dim BackupFileName As String = CurrentSite.Code.Trim & "_ARCHIVE_" & DateTime.Now.ToString("yyyy_MM_dd_hhmmss") & ".bak"
+				Dim BackupFileName As String = CurrentSite.Code.Trim & "_ARCHIVE_" & DateTime.Now.ToString("yyyy_MM_dd_HHmmss") & ".bak"
 
 				'8.2.6
 				If GlobalSettings.StationConfig.ServerName.Trim = GlobalSettings.Station.Name.Trim Then

@@ -70,7 +70,7 @@ Public Class frmResetPINs
                 di.Create()
             End If
             ' The millisecond field keeps file names apart for runs within the same second.
-            export.FileName = Path.Combine(di.FullName, "PINReset_" & modMisc.DateNow.ToString("MMddyyyyhhmmssfff") & ".csv")
+            export.FileName = Path.Combine(di.FullName, "PINReset_" & modMisc.DateNow.ToString("MMddyyyyHHmmssfff") & ".csv")
             export.Export(changedPINs)
 
             'Print the associated report.

@@ -2080,9 +2080,9 @@ Partial Public Class ucInmate
                             Dim pRelease As New CalbemexDebitSCPInterface()
                             Dim sReleaseFolder As String = Path.Combine(Globals.GlobalSettings.UserOptions.ICSEnforcerExportPath, "released")
                             ' The file name is "released", then the resident ID string, then a
-                            ' timestamp in MMddyyyyhhmmss form (hh is the 12-hour clock), then
+                            ' timestamp in MMddyyyyHHmmss form (HH is the 24-hour clock), then
                             ' ".txt".
-                            pRelease._NameOfFile = Path.Combine(sReleaseFolder, "released" & _Inmate.ResidentIDString & Date.Now.ToString("MMddyyyyhhmmss") & ".txt")
+                            pRelease._NameOfFile = Path.Combine(sReleaseFolder, "released" & _Inmate.ResidentIDString & Date.Now.ToString("MMddyyyyHHmmss") & ".txt")
                             ' The folder is created before the export so the file can be written.
                             If Not Directory.Exists(sReleaseFolder) Then
                                 Directory.CreateDirectory(sReleaseFolder)

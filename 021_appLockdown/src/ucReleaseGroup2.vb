@@ -419,9 +419,9 @@ Public Class ucReleaseGroup2
                                     End If
 
                                     rexp.FileName = Path.Combine(Path.Combine(GlobalSettings.UserOptions.ICSKioskInterfacePath(""), "Residents"),
-                                                        GlobalSettings.UserOptions.ICSAgencyID("") & "_inmate_" & DateTime.Now.ToString("yyyyMMddhhmmss") & ".xml")
+                                                        GlobalSettings.UserOptions.ICSAgencyID("") & "_inmate_" & DateTime.Now.ToString("yyyyMMddHHmmss") & ".xml")
                                     rexp.SharedDocumentFileName = Path.Combine(Path.Combine("[ICSKioskInterfacePath]", "Residents"),
-                                                        GlobalSettings.UserOptions.ICSAgencyID("") & "_inmate_" & DateTime.Now.ToString("yyyyMMddhhmmss") & ".xml")
+                                                        GlobalSettings.UserOptions.ICSAgencyID("") & "_inmate_" & DateTime.Now.ToString("yyyyMMddHHmmss") & ".xml")
                                     rexp.Export()
                                 End If
                             Catch EX As Exception

@@ -322,7 +322,7 @@ Public Class ucResidentDebtCollectionList
                                 If Globals.GlobalSettings.UserOptions.PayMyJailerOnlyNewDebts Then
                                     Dim pmjExporter As New PayMyJailerExport
                                     ' The millisecond stamp gives each run its own file name.
-                                    Dim contentFileName As String = "PMJ_" & Date.Now.ToString("MMddyyyyhhmmssfff") & ".csv"
+                                    Dim contentFileName As String = "PMJ_" & Date.Now.ToString("MMddyyyyHHmmssfff") & ".csv"
                                     Dim restr As New RestrictionList
                                     Dim firmEntitiesExcluded As New FinancialEntityList
                                     Dim firmEntities As New FinancialEntityList

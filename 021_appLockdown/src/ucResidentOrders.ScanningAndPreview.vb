@@ -106,9 +106,9 @@ Partial Public Class ucResidentOrders
                     If archiveDir.Exists = False Then archiveDir.Create()
                     Dim name As String = sofFile.Name
                     ' IndexOf takes the first match of the extension text, and the timestamp goes
-                    ' in there, so "batch.sof" becomes "batch-yyyyMMddhhmmss.sof".
+                    ' in there, so "batch.sof" becomes "batch-yyyyMMddHHmmss.sof".
                     Dim subpos As Integer = name.IndexOf(sofFile.Extension)
-                    Dim mingname As String = name.Insert(subpos, "-" & DateTime.Now.ToString("yyyyMMddhhmmss"))
+                    Dim mingname As String = name.Insert(subpos, "-" & DateTime.Now.ToString("yyyyMMddHHmmss"))
                     ' Moving the file into the Archive subfolder keeps it out of the next picker,
                     ' which lists *.sof in SiteDir's top directory only.
                     sofFile.MoveTo(IO.Path.Combine(archiveDir.FullName, mingname))

@@ -52,9 +52,9 @@ Namespace GenericImport
                 Dim oFileNameNoExtension As String = oFileInfo.Name.Replace(oFileInfo.Extension, "")
 
                 Dim oExport As New UCBillResponseExport
-                ' hh is a 12-hour hour with no AM/PM marker, and the finest unit is the second, so
-                ' two exports from the same source can get the same name.
-                oExport.FileName = IO.Path.Combine(_Options.UCBillExportPath, oFileNameNoExtension & "_response_" & DateNow.ToString("MMddyyyyhhmmss") & ".csv")
+                ' The finest unit is the second, so two exports from the same source in one
+                ' second can get the same name.
+                oExport.FileName = IO.Path.Combine(_Options.UCBillExportPath, oFileNameNoExtension & "_response_" & DateNow.ToString("MMddyyyyHHmmss") & ".csv")
                 oExport.ImportedLines = _UCExportLines
                 oExport.Export()
             End If
