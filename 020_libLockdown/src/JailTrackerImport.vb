@@ -300,10 +300,10 @@ Public Class JailTrackerImport
                 If F.PhonePassword = 0 Then
 
                     'generate phone pin
-                    If IsDate(ImportData.Birthday) Then
+                    If ImportData.Birthday <> New DateTime(1900, 1, 1) Then
 
                         ' The PIN is the birthday as MMDD, so 7 March gives 0307. A birthday that
-                        ' failed to parse is 1 January 1900 and gives 0101.
+                        ' failed to parse is 1 January 1900 and gives no PIN.
                         F.PhonePassword = (F.Birthday.Month.ToString.PadLeft(2, "0"c) & F.Birthday.Day.ToString.PadLeft(2, "0"c)).ToString
 
                     End If

@@ -196,7 +196,7 @@ Public Class SunGardOSSIIO
 		' integer, so month 7, day 4 gives "0704", which is 704. The leading zero is lost.
 		If Globals.GlobalSettings.UserOptions.SunGardOSSIPINImportEnabled Then
 			If NewResident.PhonePassword = 0 Then
-				If IsDate(NewResident.Birthday) Then _
+				If NewResident.Birthday <> Date.MinValue AndAlso Date.Compare(NewResident.Birthday, #1/1/1800#) <> 0 Then _
 				  NewResident.PhonePassword = CInt(NewResident.Birthday.Month.ToString.PadLeft(2, "0"c) & NewResident.Birthday.Day.ToString.PadLeft(2, "0"c).ToString)
 			End If
 		End If
@@ -248,14 +248,14 @@ Public Class SunGardOSSIIO
 		' residents stored with this option on.
 		If Globals.GlobalSettings.UserOptions.SunGardOSSITrimLeadingZeros Then
 			L.InmateID = L.InmateID.TrimStart("0"c)
-			L.LocalID = L.LocalID.TrimStart("0"c)
+			If L.LocalID IsNot Nothing Then L.LocalID = L.LocalID.TrimStart("0"c)
 		End If
 		Return L
 	End Function
 	''' <summary>
 	''' Compares with a case-insensitive match. File values are compared untrimmed while stored
 	''' values were trimmed on import, so a padded field always counts as changed. Dates are parsed
-	''' as yyyyMMdd here without a length check.
+	''' as yyyyMMdd here; only a blank birthday or book-in date is checked before parsing.
 	''' </summary>
 	Private Function ResidentsAreEqual(LineData As ImportLine) As Boolean
 		ResidentsAreEqual = False
@@ -279,9 +279,12 @@ Public Class SunGardOSSIIO
 		If String.Compare(Resident.Location3, LineData.Unit, True) <> 0 Then Return False
 		If String.Compare(Resident.Location4, LineData.Bed, True) <> 0 Then Return False
 		If String.Compare(Resident.SocialSecurityID.Replace("-", ""), LineData.SSN, True) <> 0 Then Return False
-		If Date.Compare(Resident.BookInDate, New Date(CInt(LineData.BookInDate.Substring(0, 4)), CInt(LineData.BookInDate.Substring(4, 2)), CInt(LineData.BookInDate.Substring(6, 2)))) <> 0 Then Return False
-		If Date.Compare(Resident.Birthday, New Date(CInt(LineData.Birthday.Substring(0, 4)), CInt(LineData.Birthday.Substring(4, 2)), CInt(LineData.Birthday.Substring(6, 2)))) <> 0 _
-		  Or (Date.Compare(Resident.Birthday, #1/1/1800#) = 0 And LineData.Birthday.Length = 0) Then Return False
+		If LineData.BookInDate.Length > 0 AndAlso Date.Compare(Resident.BookInDate, New Date(CInt(LineData.BookInDate.Substring(0, 4)), CInt(LineData.BookInDate.Substring(4, 2)), CInt(LineData.BookInDate.Substring(6, 2)))) <> 0 Then Return False
+		If LineData.Birthday.Length = 0 Then
+			If Date.Compare(Resident.Birthday, #1/1/1800#) = 0 Then Return False
+		ElseIf Date.Compare(Resident.Birthday, New Date(CInt(LineData.Birthday.Substring(0, 4)), CInt(LineData.Birthday.Substring(4, 2)), CInt(LineData.Birthday.Substring(6, 2)))) <> 0 Then
+			Return False
+		End If
 		If Resident.EthnicCode <> GetEthnicCode(LineData.Ethnicity) Then Return False
 		If String.Compare(Resident.Gender, IIf(LineData.Gender = "F", "F", "M"), True) <> 0 Then Return False
 
