@@ -84,7 +84,7 @@ Public Class SunGardOSSIWithBilling
 			tmpBookingID = FileData.InternalBookingID.Trim
 		End If
 
-		_Residents.DBFind(True, FinancialEntityList.DBFindEnum.BookingID, FileData.InternalBookingID.Trim)
+		_Residents.DBFind(True, FinancialEntityList.DBFindEnum.BookingID, tmpBookingID)
 		If _Residents.Count < 1 Then
 			_Residents.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, FileData.InmateID.Trim)
 			If _Residents.Count < 1 Then
