@@ -63,9 +63,9 @@ Public Class SynergisticSync
 
         'Lock down data breaks only update record when different.
         If Resident.CompareInformationFields(ImportLine.ID, Nothing, ImportLine.FirstName, ImportLine.MiddleName, ImportLine.LastName, Nothing, Nothing,
-        CDate(ImportLine.DOB), New Date(1900, 1, 1), ImportLine.Location, Nothing, Nothing, Nothing, True, ImportLine.SSN, Nothing, Nothing, Nothing, Nothing, Nothing, 0) Then
-            ' Reached only when CompareInformationFields reports a difference. DOB goes through
-            ' CDate in that call, so an unparsable DOB throws first.
+        If(IsDate(ImportLine.DOB), CDate(ImportLine.DOB), Nothing), New Date(1900, 1, 1), ImportLine.Location, Nothing, Nothing, Nothing, True, ImportLine.SSN, Nothing, Nothing, Nothing, Nothing, Nothing, 0) Then
+            ' Reached only when CompareInformationFields reports a difference. An unparsable DOB
+            ' is passed to that call as Nothing.
             _UpdatedResidents += 1
             Resident.ResidentIDString = ImportLine.ID
             Resident.LastName = ImportLine.LastName
@@ -173,6 +173,7 @@ Public Class SynergisticSync
                         ' resident uncounted, and the loop continues.
                         _ClosedResidents += 1
                     Catch ex As Exception
+                        EventLogEntry(Me.GetType, "Synergistic Interface could not close resident " & Resident.ResidentIDString & ": " & ex.Message, EventLogType.Information)
                     End Try
                 End If
             End If
