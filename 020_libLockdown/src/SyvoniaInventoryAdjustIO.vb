@@ -47,7 +47,7 @@ Public Class SyvoniaInventoryAdjustIO
                 Dim Price As ProductPrice = _Prices.Find(ProductPriceList.FindEnum.ByProductID, Product.ProductID)
                 ' Only counts that differ from stock produce an adjustment. Units are the count
                 ' minus available stock, so counted 10 with 7 available gives +3.
-                If CDbl(ImportLine.AdjustQty) - Product.GetQtyOnHand(Nothing, GlobalSettings.InventoryLocations, Date.Now, True) <> 0 Then
+                If CDbl(ImportLine.AdjustQty) - Product.GetQtyAvailable(Nothing, GlobalSettings.InventoryLocations, Date.Now, True) <> 0 Then
                     _Detail = _RcptDetails.NewInventoryDetail
                     _Detail.Type = InventoryDetail.InventoryDetailType.InventoryAdjustmentCount
                     _Detail.DateReceived = Now
@@ -66,10 +66,12 @@ Public Class SyvoniaInventoryAdjustIO
                     Product.IsActive = True
                     Product.SalePrice = CDbl(ImportLine.TotalCost) * 100R
                     Product.DBUpdate()
-                    Price.IsActive = True
-                    Price.ResidentPrice = CDbl(ImportLine.TotalCost) * 100R
-                    Price.SitePrice = CDbl(ImportLine.TotalCost) * 100R
-                    Price.DBUpdate()
+                    If Price IsNot Nothing Then
+                        Price.IsActive = True
+                        Price.ResidentPrice = CDbl(ImportLine.TotalCost) * 100R
+                        Price.SitePrice = CDbl(ImportLine.TotalCost) * 100R
+                        Price.DBUpdate()
+                    End If
                 End If
                 ' Products recorded here are not deactivated by AfterImport.
                 _ProductsFound.Add(Product.ProductID)
@@ -80,6 +82,7 @@ Public Class SyvoniaInventoryAdjustIO
 
     Protected Overrides Function BeforeImport() As String
         _RcptDetails.Clear()
+        _ProductsFound.Clear()
         Dim Customer As CustomerDetail = GlobalSettings.CustomerSiteDetails.Item(0)
         ' Prices come from the price list of the first customer site.
         _PriceLists.DBFind(PriceListList.DBFindEnum.ByID, Customer.PriceListID)
@@ -171,7 +174,7 @@ Public Class SyvoniaInventoryAdjustIO
 
 		' The file name timestamp is to the second, so two exports in the same second share a
 		' name.
-		FileName = System.IO.Path.Combine(Customer.GetCustomerIOPath(True), "InventoryLevels" & Date.Now.ToString("MMddyyyyhhmmss") & ".txt")
+		FileName = System.IO.Path.Combine(Customer.GetCustomerIOPath(True), "InventoryLevels" & Date.Now.ToString("MMddyyyyHHmmss") & ".txt")
 		ExportFile()
 		Return FileName
 

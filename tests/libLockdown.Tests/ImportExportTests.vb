@@ -416,4 +416,23 @@ Public Class ImportExportTests
         Assert.Equal(1500L, CLng(Assert.Single(Residents).GetPrimaryAccountBalance))
     End Sub
 
+    <Fact>
+    Public Sub SyvoniaInventoryImportAdjustsAProductThatTheCustomersPriceListLacks()
+        Dim Soap As New Product
+        Soap.ShortDescription = "SYVONIA SOAP"
+        Soap.OrderCode = 7301
+        Soap.IsActive = True
+        Soap.DBNew()
+        Globals.GlobalSettings.LoadCustomerSites()
+        Globals.GlobalSettings.LoadInventoryLocations()
+
+        ' Item code, counted quantity, cost in dollars.
+        Dim FileName As String = Path.Combine(_Folder, "inventory.csv")
+        File.WriteAllLines(FileName, {"7301,7,1.25"})
+        Dim Import As New SyvoniaInventoryAdjustIO With {.FileName = FileName, .Inventory = Globals.GlobalSettings.InventoryLocations(0)}
+        Import.Import()
+
+        Assert.Equal(7, Soap.GetQtyOnHand(Nothing, Globals.GlobalSettings.InventoryLocations, Date.Now, True))
+    End Sub
+
 End Class
