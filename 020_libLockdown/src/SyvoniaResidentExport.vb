@@ -28,7 +28,7 @@ Public Class SyvoniaResidentExport
 		If Not ExportDir.Exists Then
 			ExportDir.Create()
 		End If
-        _FileName = System.IO.Path.Combine(ExportPath, Date.Now.ToString("yyyMMddhhmmss") & "-inmates.txt")
+        _FileName = System.IO.Path.Combine(ExportPath, Date.Now.ToString("yyyMMddHHmmss") & "-inmates.txt")
         Dim SessionList As New FinancialEntityList
         SessionList.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident)
         Try
