@@ -25,7 +25,7 @@ Public Class TALSALIAPhoneInterface
             ' local row.
             Dim response As TALSALIADebitTimeProxy.TALSALIARefundResponse = restful.RefundInmate(GlobalSettings.UserOptions.ExportSiteCode,
                                                                                        TALSALIADebitTimeProxy.TALSALIAProducts.PIN_DEBIT_PHONE_TIME,
-                                                                                       npt.Guid, Inmate.EntityID)
+                                                                                       npt.Guid, Inmate.ResidentIDString)
 
             rc = CType(response.statusCode, libLockdown.TALSALIADebitTimeProxy.TALSALIAResponseCodes)
 
@@ -72,7 +72,7 @@ Public Class TALSALIAPhoneInterface
 
             Dim talsaliaRefundResponse As TALSALIADebitTimeProxy.TALSALIARefundResponse = restful.RefundInmate(GlobalSettings.UserOptions.ExportSiteCode,
                                                                                                 libLockdown.TALSALIADebitTimeProxy.TALSALIAProducts.PIN_DEBIT_PHONE_TIME,
-                                                                                                refundGuid, Entity.ResidentIDString)
+                                                                                                refundGuid, residentId)
             ' A failure response, when present, supplies the status instead of the main response.
             rc = If(IsNothing(talsaliaRefundResponse.FailureResponse), talsaliaRefundResponse.statusCode, talsaliaRefundResponse.FailureResponse.statusCode)
 
