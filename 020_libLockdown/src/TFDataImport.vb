@@ -160,10 +160,10 @@ Public Class TFDataImport
             tmpUser.SetSecurity(User.UserAccessFlag.Checks, CBool(rdr.Item("bWriteInmateCheck")))
             tmpUser.SetSecurity(User.UserAccessFlag.CheckReconcile, CBool(rdr.Item("bReconcileCheckbook")))
             tmpUser.SetSecurity(User.UserAccessFlag.OnsiteOrderEntry, CBool(rdr.Item("bCommissaryEntry")))
-            tmpUser.SetSecurity(User.UserAccessFlag.OnsiteCreditPost, CBool(rdr.Item("bCommissarySend")))
+            tmpUser.SetSecurity(User.UserAccessFlag.OnsiteOrderPost, CBool(rdr.Item("bCommissarySend")))
             ' The legacy commissary entry and send rights feed both the onsite and offsite flags.
             tmpUser.SetSecurity(User.UserAccessFlag.OffsiteOrderEntry, CBool(rdr.Item("bCommissaryEntry")))
-            tmpUser.SetSecurity(User.UserAccessFlag.OffsiteCreditPost, CBool(rdr.Item("bCommissarySend")))
+            tmpUser.SetSecurity(User.UserAccessFlag.OffsiteOrderPost, CBool(rdr.Item("bCommissarySend")))
             tmpUser.SetSecurity(User.UserAccessFlag.UserUpdate, CBool(rdr.Item("bUserUpdate")))
             tmpUser.SetSecurity(User.UserAccessFlag.CashDisburse, CBool(rdr.Item("bCloseForCash")))
             tmpUser.SetSecurity(User.UserAccessFlag.IsManager, CBool(rdr.Item("bOptions")))
