@@ -174,10 +174,9 @@ Public Class TFDataImportInventory
                 iProdIDMap.Add(Product.ProductID.ToString, Reader!iProdID)
             End If
 
-            If DBToLong(Reader!iPrimaryVendorID) > 0 Then
+            If DBToLong(Reader!iPrimaryVendorID) > 0 AndAlso VendorIDMap.ContainsKey(Reader!iPrimaryVendorID) Then
                 ' Hashtable compares boxed keys with Equals, so this key must have the same
-                ' runtime type as iVendorID had when added. A missing key returns Nothing, which
-                ' becomes 0 here.
+                ' runtime type as iVendorID had when added.
                 VendorGuid = VendorIDMap(Reader!iPrimaryVendorID)
                 PrimaryVendorID = VendorGuid
                 IProduct.Vendor1ID = VendorGuid
@@ -214,7 +213,7 @@ Public Class TFDataImportInventory
                 VendorProduct.DBNew(Nothing)
             End If
 
-            If DBToLong(Reader!iSecVendorID) > 0 Then
+            If DBToLong(Reader!iSecVendorID) > 0 AndAlso VendorIDMap.ContainsKey(Reader!iSecVendorID) Then
                 VendorGuid = VendorIDMap(Reader!iSecVendorID)
 
                 ' A secondary vendor equal to the primary is skipped, so a product never gets two
@@ -433,13 +432,17 @@ Public Class TFDataImportInventory
         For Each InventoryDetail In InventoryDetails
             'new booking
             Reader = TCDatabase.GetReader("select top 1 InventoryAdjHistory.*  FROM InventoryAdjHistory WHERE iQuantity > 0 AND iProdID = " & CLng(iProdIDMap(InventoryDetail.ProductID.ToString)) & " ORDER BY tDate DESC")
-            Reader.Read()
-            ' Cost is stored in hundredths, and assigning the Double to an Integer rounds to the
-            ' nearest whole number, with halves going to the even one. For example, 2.345 becomes
-            ' 234, and 1.50 on 12 units gives 150 and a total of 1800.
-            LastReceived = (CDbl(Reader!fCostPer) * 100)
-            InventoryDetail.UnitRcvTotalAmount = (LastReceived * InventoryDetail.UnitsReceived)
-            Reader.Close()
+            Try
+                If Reader.Read() Then
+                    ' Cost is stored in hundredths, and assigning the Double to an Integer rounds to the
+                    ' nearest whole number, with halves going to the even one. For example, 2.345 becomes
+                    ' 234, and 1.50 on 12 units gives 150 and a total of 1800.
+                    LastReceived = (CDbl(Reader!fCostPer) * 100)
+                    InventoryDetail.UnitRcvTotalAmount = (LastReceived * InventoryDetail.UnitsReceived)
+                End If
+            Finally
+                Reader.Close()
+            End Try
         Next
         ' An empty list posts no adjustment. Otherwise every line goes into one receipt at the
         ' first inventory location.
