@@ -34,9 +34,9 @@ Inherits Global.libLockdown.TFFileIOBase
 
   Protected Sub AddExportField(ByVal Data As String, ByVal AddQuotes As Boolean)
     If AddQuotes Then _FileContents.Append("""")
-    ' The delimiter is stripped, CRLF becomes a space and double quotes become single quotes, so
-    ' no value can split a field or row. With ";", "a;b" becomes "ab".
-    _FileContents.Append(Data.Replace(Delimiter, "").Replace(vbCrLf, " ").Replace("""", "'"))
+    ' The delimiter is stripped, each line break (CRLF, CR or LF) becomes a space and double quotes
+    ' become single quotes, so no value can split a field or row. With ";", "a;b" becomes "ab".
+    _FileContents.Append(Data.Replace(Delimiter, "").Replace(vbCrLf, " ").Replace(vbCr, " ").Replace(vbLf, " ").Replace("""", "'"))
     If AddQuotes Then _FileContents.Append("""")
     _FileContents.Append(Delimiter)
   End Sub
