@@ -80,12 +80,12 @@ Public Class TFPreorderIO  'Fixed length fields
         ' Seeding with the line number makes the same line number always produce the same product
         ' and resident.
         R = New Random(CInt(LineNumber))
-        ProductValue = R.Next(0, CInt(ProductCount - 1))
+        ProductValue = R.Next(0, CInt(ProductCount))
 
         Dim P As Product = GlobalSettings.SiteProducts(ProductValue)
 
         If mvarFF.Count > 0 Then
-            TT = R.Next(0, mvarFF.Count - 1)
+            TT = R.Next(0, mvarFF.Count)
 
             L = mvarFF(TT).ResidentIDString.ToString.PadRight(10)
         Else

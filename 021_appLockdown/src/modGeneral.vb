@@ -1148,7 +1148,7 @@ Module modGeneral
             ' The fixed seed gives the same sequence of picks on every run. The product is chosen
             ' once and used for every row.
             rnd = New Random(1)
-            ProductIndex = rnd.Next(0, ProductCount - 1)
+            ProductIndex = rnd.Next(0, ProductCount)
             TestProduct = _Products(ProductIndex)
 
             ' Runs before JoinTransaction, so this delete is not undone by the rollback below.
@@ -1159,7 +1159,7 @@ Module modGeneral
                 Do
                     If _Residents.Count > 0 Then
                         ReceiptNumber += 1
-                        ResidentIndex = rnd.Next(0, _Residents.Count - 1)
+                        ResidentIndex = rnd.Next(0, _Residents.Count)
                         TestResident = _Residents(ResidentIndex)
                         db.SQLNonQueryNoTimeout("Insert into handheldtransactions values('1201', " & TestProduct.ProductID & ", " & TestResident.EntityID & ", 1, " & rnd.Next(1, 10) & ", 0, " & rnd.Next(10, 200) & ", 8250, '" & Date.Now.ToShortDateString & "', " & ReceiptNumber & ", 0," & ReceiptNumber & ")")
                         If ReceiptNumber Mod 100 = 0 Then
