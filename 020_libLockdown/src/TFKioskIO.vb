@@ -62,7 +62,7 @@ Public Class TFKioskIO
         Dim LineCount As Integer
         Dim Contents As String = _FileContents.ToString
         Dim Lines() As String = Contents.Split(ControlChars.Cr)
-        LineCount = Lines.Length
+        LineCount = Lines.Length - 1
         sb.Append(StripSemiColon("Accounts") + ";")
         sb.Append(StripSemiColon("1") + ";")
         ' CStr on a Date follows the current culture, so the date format depends on the machine's

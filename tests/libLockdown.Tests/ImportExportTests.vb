@@ -435,4 +435,23 @@ Public Class ImportExportTests
         Assert.Equal(7, Soap.GetQtyOnHand(Nothing, Globals.GlobalSettings.InventoryLocations, Date.Now, True))
     End Sub
 
+    ''' <summary>
+    ''' The kiosk's account list (-ATM): the header's record count is the number of residents listed.
+    ''' </summary>
+    <Fact>
+    Public Sub KioskAccountListCountsItsResidentsInTheHeader()
+        Dim Resident As FinancialEntity = New FinancialEntityList().NewEntity
+        Resident.EntityGroup = FinancialEntity.EntityGroupEnum.Resident
+        Resident.ResidentIDString = "K100"
+        Resident.LastName = "KEYS"
+        Resident.OpenEntity(Globals.GlobalSettings.Database, 0, Transaction.AddTypeEnum.Cash, "")
+
+        Dim FileName As String = Path.Combine(_Folder, "Accounts.txt")
+        Dim Export As New TFKioskIO With {.FileName = FileName}
+        Export.ExportKioskList()
+
+        Dim Lines() As String = File.ReadAllLines(FileName)
+        Assert.Equal(Lines.Length - 1, CInt(Lines(0).Split(";"c)(3)))
+    End Sub
+
 End Class
