@@ -37,7 +37,7 @@ Public Class TFPriceListIOCACTAS
             prodPr = _Prices.Find(ProductPriceList.FindEnum.ByProductID, prod.ProductID)
             If prodPr Is Nothing Then prodPr = New ProductPrice
             prodPr.IsActive = True
-            If Not IsNumeric(pl.ResidentPrice) Then
+            If Double.IsNaN(pl.ResidentPrice) Then
                 prodPr.ResidentPrice = 0
                 prodPr.IsActive = False
             Else
@@ -76,7 +76,11 @@ Public Class TFPriceListIOCACTAS
         Dim i As String()
         i = Line.Split(";"c)
         pl.OrderCode = i(TFPriceListIOTCFormat.ORDERCODE)
-        pl.ResidentPrice = CDbl(i(TFPriceListIOTCFormat.SALEPRICE))
+        If IsNumeric(i(TFPriceListIOTCFormat.SALEPRICE)) Then
+            pl.ResidentPrice = CDbl(i(TFPriceListIOTCFormat.SALEPRICE))
+        Else
+            pl.ResidentPrice = Double.NaN
+        End If
         pl.TaxAble = i(TFPriceListIOTCFormat.TAXABLE)
         Return pl
     End Function
