@@ -55,7 +55,7 @@ Public Class TFProductIO_TC
         _SalePrice = CStr(CDbl(tsa(3)) * 100D)
         _VendorPrice = CStr(CDbl(tsa(2)) * 100D)
         _TaxRate = CStr(CDbl(tsa(4)))
-        If tsa.Length > 11 Then _GroupCode = tsa(11)
+        If tsa.Length > 11 Then _GroupCode = tsa(11) Else _GroupCode = Nothing
         If Not IsNumeric(_OrderCode.Trim) Then Throw New Exception("Line " & LineNumber.ToString & " has a non-numeric order code.")
         If Not IsNumeric(_SalePrice.Trim) Then Throw New Exception("Line " & LineNumber.ToString & " has a non-numeric sale price.")
         If Not IsNumeric(_VendorPrice.Trim) Then Throw New Exception("Line " & LineNumber.ToString & " has a non-numeric vendor price.")
