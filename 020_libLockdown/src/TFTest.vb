@@ -20,10 +20,10 @@ Public Class TFTest
         For i As Long = 0 To MaxTrans
             ' The upper bound is exclusive, so tt is 1 to 4, one per Select Case branch.
             tt = random.Next(1, 5)
-            res = random.Next(0, rl.Count - 1)
+            res = random.Next(0, rl.Count)
             r = rl(res)
 
-            sfn = random.Next(0, sfl.Count - 1)
+            sfn = random.Next(0, sfl.Count)
             sf = sfl(sfn)
 
             ' Amount is 0 to 9999.
