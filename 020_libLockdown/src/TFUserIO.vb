@@ -50,12 +50,12 @@ Public Class TFUserIO
                 For Each GroupAssignment As String In GroupAssignmentsList
                     If GroupAssignment.Length > 0 Then
                         Groups = New UserList
-                        ' The lookup uses the trimmed, upper-cased name, but a missing group is
-                        ' created with the text exactly as it appears in the file.
+                        ' The lookup uses the trimmed, upper-cased name, and a missing group is
+                        ' created with the trimmed name.
                         Groups.DBFind(UserList.DBFindEnum.ByUserName, GroupAssignment.Trim.ToUpper)
                         Group = New User
                         If Groups.Count = 0 Then
-                            Group.UserName = GroupAssignment
+                            Group.UserName = GroupAssignment.Trim
                             Group.IsGroupTemplate = True
                             Group.IsActive = True
                             Group.IsImported = True
@@ -112,6 +112,7 @@ Public Class TFUserIO
                                 UserFound.DBUpdate(Nothing)
                             End If
 
+                            If TheData.Group IsNot Nothing Then
                             AssignedGroups = UserFound.UserGroupAssignments
                             GroupsInList = New List(Of Integer)
                             GroupAssignmentsList = TheData.Group.Split("|")
@@ -124,7 +125,7 @@ Public Class TFUserIO
                                     Dim Group As New User
                                     If Groups.Count = 0 Then
                                         Group.RunExtraDBChecks = False
-                                        Group.UserName = GroupAssignment
+                                        Group.UserName = GroupAssignment.Trim
                                         Group.IsGroupTemplate = True
                                         Group.IsActive = True
                                         Group.IsImported = True
@@ -147,6 +148,7 @@ Public Class TFUserIO
                                     UserFound.RemoveGroupAssignment(AssignedGroup.GroupID)
                                 End If
                             Next
+                            End If
                         End If
                     Else
                         _IssuesEncountered &= String.Format("UseName: {0} cannot be updated by user import as it is not an imported account.{1}", TheData.Username, vbCrLf)

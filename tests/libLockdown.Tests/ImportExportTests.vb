@@ -454,4 +454,29 @@ Public Class ImportExportTests
         Assert.Equal(Lines.Length - 1, CInt(Lines(0).Split(";"c)(3)))
     End Sub
 
+    ''' <summary>
+    ''' A user import that updates accounts reads a line without the group field, as the user
+    ''' export writes it, and leaves the account's groups as they are.
+    ''' </summary>
+    <Fact>
+    Public Sub UserImportUpdatesAnAccountFromALineWithoutGroups()
+        Globals.GlobalSettings.UserOptions.UserImportUpdatesRecords = True
+        Try
+            Dim FileName As String = Path.Combine(_Folder, "Users.csv")
+            File.WriteAllLines(FileName, {"UIMPORT;JOHN;DOE;IMPORT;True;False;0;0;CLERKS"})
+            Dim First As New TFUserIO With {.IsUnitTest = True, .FileName = FileName}
+            First.Import()
+            File.WriteAllLines(FileName, {"UIMPORT;JONATHAN;DOE;IMPORT;True;False;0;0"})
+            Dim Again As New TFUserIO With {.IsUnitTest = True, .FileName = FileName}
+            Again.Import()
+
+            Dim Users As New UserList
+            Users.DBFind(UserList.DBFindEnum.ByUserName, "UIMPORT")
+            Assert.Equal("JONATHAN", Users(0).FirstName)
+            Assert.Equal(1, Users(0).UserGroupAssignments.Count)
+        Finally
+            Globals.GlobalSettings.UserOptions.UserImportUpdatesRecords = False
+        End Try
+    End Sub
+
 End Class
