@@ -120,7 +120,8 @@ Public Class TFVendingMachineIO : Inherits TFFileFromString
         'Delete all the vending location assignments (if needed)
         Me._VendingLocations.DBFind(True, VendingLocationList.DBFindEnum.AllOffsite, Nothing)
         ' These reloads use AllOffsite and ActiveOffsite rather than BeforeImport's customer
-        ' filter. Every loaded row not marked as processed is deleted or deactivated below.
+        ' filter. Every loaded row not marked as processed is deleted or deactivated below; a
+        ' machine only when it is this customer's.
         Me._VendingLocationDetails.DBFind(True, VendingLocationDetailList.DBFindEnum.ByVendingLocationIDList, Me._VendingLocations.BuildList(VendingLocationList.BuildListEnum.VendingLocationID))
         'Populate the updated vending machines
         Me._VendingMachines.DBFind(True, VendingMachineList.DBFindEnum.ActiveOffsite, Nothing)
@@ -141,7 +142,7 @@ Public Class TFVendingMachineIO : Inherits TFFileFromString
         Next
         'Deactivate everything not processed
         For Each vm As VendingMachine In Me._VendingMachines
-            If Not Me._ProcessedVendingMachines.Contains(vm.VendingMachineID) Then
+            If vm.CustomerID = Me._Customer.EntityID AndAlso Not Me._ProcessedVendingMachines.Contains(vm.VendingMachineID) Then
                 vm.IsActive = False
                 vm.DBUpdate(Nothing)
             ElseIf _ProductOverrideDict.ContainsKey(vm.VendingMachineID) Then
@@ -265,10 +266,13 @@ Public Class TFVendingMachineIO : Inherits TFFileFromString
                     vl = Me._VendingLocations.FindByType(VendingLocationList.FindEnum.ByGUIDReference, ivml.LocationGUID)
                     If IsNothing(vl) Then Throw New ArgumentException("Missing Vending Location " & ivml.LocationGUID)
                 End If
-                ' The customer's default location is not written onto the machine. This matches
+                ' The customer's default location is stored on the machine as -1. This matches
                 ' the export, which writes the default location for a machine with location -1.
                 If vl.VendingLocationID <> Me._CustomerDetail.VendingLocationID Then
                     vm.VendingLocationID = vl.VendingLocationID
+                    vm.DBUpdate(Nothing)
+                Else
+                    vm.VendingLocationID = -1
                     vm.DBUpdate(Nothing)
                 End If
                 'Mark that we have processed this line

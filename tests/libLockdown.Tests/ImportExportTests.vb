@@ -479,4 +479,37 @@ Public Class ImportExportTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' One customer's vending machine file leaves the machines of the site's other customers
+    ''' active.
+    ''' </summary>
+    <Fact>
+    Public Sub VendingMachineFileLeavesOtherCustomersMachinesActive()
+        Dim Customers As New List(Of FinancialEntity)
+        For Each Name As String In {"VEND NORTH", "VEND SOUTH"}
+            Dim Customer As FinancialEntity = New FinancialEntityList().NewEntity
+            Customer.EntityGroup = FinancialEntity.EntityGroupEnum.CustomerSite
+            Customer.Name = Name
+            Customer.LastName = Name
+            Customer.OpenEntity(Globals.GlobalSettings.Database, 0, Transaction.AddTypeEnum.Cash, "")
+            Dim Detail As New CustomerDetail With {.EntityID = Customer.EntityID}
+            Detail.DBNew()
+            Customers.Add(Customer)
+        Next
+        Dim Hall As New VendingLocation With {.LocationName = "HALL", .GUIDReference = Guid.NewGuid.ToString}
+        Hall.DBNew()
+        Dim South As New VendingMachine With {.MachineName = "SOUTH 1", .GUIDReference = Guid.NewGuid.ToString, .CustomerID = CInt(Customers(1).EntityID), .VendingLocationID = Hall.VendingLocationID}
+        South.DBNew()
+
+        ' The header (version, site code, slot count), then one machine of the north customer.
+        Dim FileName As String = Path.Combine(_Folder, "VendingMachines.csv")
+        File.WriteAllLines(FileName, {"1;" & CStr(Globals.GlobalSettings.CurrentFacility.LoftsCustomerCode) & ";0", Guid.NewGuid.ToString & ";NORTH 1;" & Hall.GUIDReference & ";-1;False"})
+        Dim Import As New TFVendingMachineIO With {.FileName = FileName, .Customer = Customers(0)}
+        Import.Import()
+
+        Dim Machines As New VendingMachineList
+        Machines.DBFind(True, VendingMachineList.DBFindEnum.ActiveByCustomerID, Customers(1).EntityID)
+        Assert.Equal("SOUTH 1", Assert.Single(Machines).MachineName)
+    End Sub
+
 End Class
