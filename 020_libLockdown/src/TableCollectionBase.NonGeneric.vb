@@ -108,6 +108,8 @@ Public Class TableCollectionBase
 
         If Not SelectRows Then
             rSelect = _Basetable.Select(filter, "", RowState)
+        Else
+            rSelect = _Basetable.Select(filter, "", RowState)
         End If
 
         For Each row In rSelect
@@ -125,6 +127,7 @@ Public Class TableCollectionBase
 
     Public Function ActivateFilter(ByVal filter As String, ByVal sort As String, Optional ByVal RowState As DataViewRowState = DataViewRowState.CurrentRows)
         _sCurrentSort = sort
+        _sLastFilter = _sCurrentFilter
         _sCurrentFilter = filter
         ' The selected rows are a snapshot; rows added or changed afterwards are not reflected
         ' until RefreshFilter is called.
@@ -223,7 +226,7 @@ Public Class TableCollectionBase
             For Each dtr In _Basetable.Rows
                 ' True when any row's current value differs from its original value for this
                 ' column.
-                If dtr(FieldName, DataRowVersion.Current) <> dtr(FieldName, DataRowVersion.Original) Then
+                If dtr.HasVersion(DataRowVersion.Current) AndAlso dtr.HasVersion(DataRowVersion.Original) AndAlso Not Object.Equals(dtr(FieldName, DataRowVersion.Current), dtr(FieldName, DataRowVersion.Original)) Then
                     Return True
                 End If
             Next
@@ -358,10 +361,7 @@ Public Class TableCollectionBase
 
     Public Sub RemoveAt(ByVal index As Integer) Implements IList.RemoveAt
         If _bFilterActive Then
-            _Baseview.RowFilter = _sCurrentFilter
-            _Baseview.Sort = _sCurrentSort
-
-            _Baseview.Table.Rows.RemoveAt(index)
+            _Basetable.Rows.Remove(_BaseFilterRows(index))
 
         Else
             _Basetable.Rows.RemoveAt(index)
