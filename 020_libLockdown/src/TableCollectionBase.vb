@@ -121,8 +121,8 @@ Public Class TableCollectionBase(Of T As TableBase)
 	End Sub
 
 	Public Sub CopyInto(ByVal ds As DataSet, ByVal filter As String, ByVal SelectRows As Boolean, ByVal RowState As DataViewRowState)
-		Dim rows() As DataRow = Nothing
-		If Not SelectRows Then
+		Dim rows() As DataRow = New DataRow() {}
+		If SelectRows Then
 			rows = _Basetable.Select(filter, "", RowState)
 		End If
 		For Each dr As DataRow In rows
@@ -155,6 +155,7 @@ Public Class TableCollectionBase(Of T As TableBase)
 		' be added or removed while the filter is active.
 		_sCurrentSort = sort
 		_sCurrentFilter = filter
+		_sLastFilter = filter
 		_BaseFilterRows = _Basetable.Select(_sCurrentFilter, _sCurrentSort, RowState)
 		_bFilterActive = True
 	End Function
@@ -269,9 +270,10 @@ Public Class TableCollectionBase(Of T As TableBase)
 	Public ReadOnly Property IsFieldModified(ByVal FieldName As String) As Boolean
 		Get
 			For Each row As DataRow In _Basetable.Rows
-				' Every row needs both versions. An Added row has no Original version and a
-				' Deleted row has no Current one, and either makes this indexer throw.
-				If row(FieldName, DataRowVersion.Current) <> row(FieldName, DataRowVersion.Original) Then
+				' Only rows with both versions are compared. An Added row has no Original version
+				' and a Deleted row has no Current one.
+				If row.HasVersion(DataRowVersion.Current) AndAlso row.HasVersion(DataRowVersion.Original) AndAlso _
+				 Not Object.Equals(row(FieldName, DataRowVersion.Current), row(FieldName, DataRowVersion.Original)) Then
 					Return True
 				End If
 			Next row
@@ -445,9 +447,7 @@ Public Class TableCollectionBase(Of T As TableBase)
 
 	Public Sub RemoveAt(ByVal index As Integer) Implements System.Collections.Generic.IList(Of T).RemoveAt, System.Collections.IList.RemoveAt
 		If _bFilterActive Then
-			_Baseview.RowFilter = _sCurrentFilter
-			_Baseview.Sort = _sCurrentSort
-			_Baseview.Table.Rows.RemoveAt(index)
+			_Basetable.Rows.Remove(_BaseFilterRows(index))
 		Else
 			_Basetable.Rows.RemoveAt(index)
 		End If
@@ -477,12 +477,8 @@ Public Class TableCollectionBase(Of T As TableBase)
 	End Property
 
 	Public Sub CopyTo(ByVal array As System.Array, ByVal index As Integer) Implements System.Collections.ICollection.CopyTo
-		If _bFilterActive Then
-			' Copies DataRow objects, not T items; CopyToT gives the wrappers.
-			_BaseFilterRows.CopyTo(array, index)
-		Else
-			_Basetable.Rows.CopyTo(array, index)
-		End If
+		Dim items As New List(Of T)(Me)
+		items.ToArray().CopyTo(array, index)
 	End Sub
 
 	Public Sub CopyToT(ByVal array() As T, ByVal index As Integer) Implements System.Collections.Generic.ICollection(Of T).CopyTo
