@@ -138,7 +138,11 @@ Public Class TagList
 	Public Overrides Sub Add(value As Tag)
 		' Only an exact type match is accepted; a subclass of Tag is rejected.
 		If value.GetType Is GetType(Tag) Then
-			_table.AddTagsRow(value.DataRow)
+			If value.DataRow.Table Is _table Then
+				' The row already belongs to this list's table (e.g. from NewTag).
+			Else
+				_table.ImportRow(value.DataRow)
+			End If
 		Else
 			Throw New Exception("Bad data type")
 		End If
@@ -153,14 +157,16 @@ Public Class TagList
 			Throw New Exception("Remove attempted with filter active")
 		End If
 
-		' Exit For after the removal is required because changing Rows inside For Each throws.
+		' Leaving the loop after the removal is required because changing Rows inside For Each throws.
 		' Rows.Remove detaches the row rather than marking it Deleted.
 		For Each row As clDatabase.dsTags.TagsRow In _table.Rows
 			If CType(row.TagID, Object) = value.TagID Then
 				_table.Rows.Remove(row)
-				Exit For
+				Return True
 			End If
 		Next row
+
+		Return False
 
 	End Function
 
