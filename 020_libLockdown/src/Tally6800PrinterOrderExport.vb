@@ -94,9 +94,9 @@ Public Class Tally6800PrinterOrderExport
 
 
         If TotalQtyVisible Then
-            ' The visible text is not padded. "3 Items      " is 13 wide against the hidden 15,
-            ' which shifts the following columns 2 left. "123 Items      " is exactly 15.
-            QtyLine = TotalQty.Trim & " Items      "
+            ' The visible text is padded to the hidden width of 15, so the following columns
+            ' stay in place.
+            QtyLine = (TotalQty.Trim & " Items").PadRight(15, " ")
         Else
             QtyLine = "               "
         End If
@@ -209,7 +209,7 @@ Public Class Tally6800PrinterOrderExport
             FileName = "c:\printouts\print" & Date.Now.Ticks & ".txt"
             ExportFile()
 
-            Dim oTCP As New Net.Sockets.TcpClient()
+            Using oTCP As New Net.Sockets.TcpClient()
             Dim ip As String = Globals.GlobalSettings.UserOptions.PrinterDirectIP
             Dim port As Integer = Globals.GlobalSettings.UserOptions.PrinterDirectPort
 
@@ -232,6 +232,7 @@ Public Class Tally6800PrinterOrderExport
 
             oNet.Close()
             oTCP.Close()
+            End Using
 
         Catch ex As Exception
             EventLogEntry(Me.GetType, "Connection to printserver failed." & vbNewLine & ex.Message, EventLogType.Error)
