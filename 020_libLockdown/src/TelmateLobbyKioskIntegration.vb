@@ -191,6 +191,7 @@ Public Class TelmateLobbyKioskIntegration
             For Each curTransfer In PendingTransactions
                 Dim strBookingNumber As String = ""
                 Dim consideredResidents As Integer = 0
+                Dim billPosted As Boolean = False
                 Try
                     If Not curTransfer Is Nothing Then
                         If curTransfer.status.ToUpper.StartsWith("PENDING") Then
@@ -232,6 +233,7 @@ Public Class TelmateLobbyKioskIntegration
                                 Else
                                     Throw New Exception("Invalid Telmate Transfer Type")
                                 End If
+                                billPosted = True
                                 'set telmate to ensure we get all pending transactions on next call
                                 'per telmate all pending transactions are cleared out via status when you call set
                                 TransactionDetail = New libLockdown.InterfaceTransactionDetail
@@ -253,6 +255,8 @@ Public Class TelmateLobbyKioskIntegration
                 Catch ex As Exception
                     SendSupportEmail(Globals.GlobalSettings.Site.Code, strBookingNumber, consideredResidents)
                     EventLogEntry(Me.GetType, "Telmate Lobby Kiosk transaction import has encountered a problem: " & ex.Message & vbCrLf & "(3)", EventLogType.Error)
+                    ' Once the bill is posted the whole batch must roll back, so the transfer stays pending.
+                    If billPosted Then Throw
                 End Try
             Next
         Else
