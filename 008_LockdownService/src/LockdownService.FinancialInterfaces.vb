@@ -1185,9 +1185,9 @@ Partial Public Class LockdownService
                         If Not DirArchive.Exists Then
                             DirArchive.Create()
                         End If
-                        ' The archive name appends a yyyyMMddhhmm stamp after the full file name,
+                        ' The archive name appends a yyyyMMddHHmm stamp after the full file name,
                         ' so it has minute resolution.
-                        fi.MoveTo(Path.Combine(DirArchive.FullName, fi.Name & Date.Now.ToString("yyyyMMddhhmm")))
+                        fi.MoveTo(Path.Combine(DirArchive.FullName, fi.Name & Date.Now.ToString("yyyyMMddHHmm")))
                     End If
                     If ErrorText.Length > 0 Then
                         EventLogEntry("UMB Reconcile Import Error(s) in file " & fi.FullName & vbCrLf & ErrorText, EventLogType.Error)
@@ -1199,7 +1199,7 @@ Partial Public Class LockdownService
                         If Not DirFailed.Exists Then
                             DirFailed.Create()
                         End If
-                        fi.MoveTo(Path.Combine(DirFailed.FullName, fi.Name & Date.Now.ToString("yyyyMMddhhmm")))
+                        fi.MoveTo(Path.Combine(DirFailed.FullName, fi.Name & Date.Now.ToString("yyyyMMddHHmm")))
                     Catch ex3 As Exception
                         EventLogEntry("Could not move file to failure folder: " & ex3.ToString, EventLogType.Error)
                     End Try
@@ -1224,7 +1224,7 @@ Partial Public Class LockdownService
                         If Not DirArchive.Exists Then
                             DirArchive.Create()
                         End If
-                        fi.MoveTo(Path.Combine(DirArchive.FullName, fi.Name & Date.Now.ToString("yyyyMMddhhmm")))
+                        fi.MoveTo(Path.Combine(DirArchive.FullName, fi.Name & Date.Now.ToString("yyyyMMddHHmm")))
                     End If
                 Catch ex As Exception
                     Try
@@ -1232,7 +1232,7 @@ Partial Public Class LockdownService
                         If Not DirFailed.Exists Then
                             DirFailed.Create()
                         End If
-                        fi.MoveTo(Path.Combine(DirFailed.FullName, fi.Name & Date.Now.ToString("yyyyMMddhhmm")))
+                        fi.MoveTo(Path.Combine(DirFailed.FullName, fi.Name & Date.Now.ToString("yyyyMMddHHmm")))
                     Catch ex3 As Exception
                         EventLogEntry("Could not move file to failure folder: " & ex3.ToString, EventLogType.Error)
                     End Try
@@ -1257,7 +1257,7 @@ Partial Public Class LockdownService
                         If Not DirArchive.Exists Then
                             DirArchive.Create()
                         End If
-                        fi.MoveTo(Path.Combine(DirArchive.FullName, fi.Name & Date.Now.ToString("yyyyMMddhhmm")))
+                        fi.MoveTo(Path.Combine(DirArchive.FullName, fi.Name & Date.Now.ToString("yyyyMMddHHmm")))
                     End If
                     If ErrorText.Length > 0 Then
                         EventLogEntry("FNB Reconcile Import Error(s) in file " & fi.FullName & vbCrLf & ErrorText, EventLogType.Error)
@@ -1269,7 +1269,7 @@ Partial Public Class LockdownService
                         If Not DirFailed.Exists Then
                             DirFailed.Create()
                         End If
-                        fi.MoveTo(Path.Combine(DirFailed.FullName, fi.Name & Date.Now.ToString("yyyyMMddhhmm")))
+                        fi.MoveTo(Path.Combine(DirFailed.FullName, fi.Name & Date.Now.ToString("yyyyMMddHHmm")))
                     Catch ex3 As Exception
                         EventLogEntry("Could not move file to failure folder: " & ex3.ToString, EventLogType.Error)
                     End Try

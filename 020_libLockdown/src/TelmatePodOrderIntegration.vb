@@ -33,10 +33,10 @@ Public Class TelmatePodOrderIntegration
             For Each CurrentOrder In Orders
                 If CurrentOrder.status.ToUpper.StartsWith("COMPLETE") Then
                     CreateLockdownOrder(CurrentOrder.telmate_order_id)
-                    ' Month, day, year, 12-hour hour and minute, then the resident key zero-padded
-                    ' to 12, e.g. key 4821 gives 000000004821. hh has no AM/PM, so morning and
-                    ' afternoon give the same value.
-                    CurrentOrder.reference_id = modMisc.DateNow.ToString("MMddyyyyhhmm") & CurrentOrder.resident_key.PadLeft(12, "0")
+                    ' Month, day, year, 24-hour hour and minute, then the resident key zero-padded
+                    ' to 12, e.g. key 4821 gives 000000004821. HH keeps morning and afternoon
+                    ' apart.
+                    CurrentOrder.reference_id = modMisc.DateNow.ToString("MMddyyyyHHmm") & CurrentOrder.resident_key.PadLeft(12, "0")
                     TelmateOrders.Add(CurrentOrder)
                 End If
             Next
@@ -126,7 +126,7 @@ Public Class TelmatePodOrderIntegration
         End If
         ' The name follows the reference_id pattern, but DateNow is read separately here and may
         ' fall in a different minute.
-        MyBase._FileName = IO.Path.Combine(Globals.GlobalSettings.UserOptions.TelmateOrderCopyFolder, modMisc.DateNow.ToString("MMddyyyyhhmm") & CWSOrder.resident_key.PadLeft(12, "0") & ".csv")
+        MyBase._FileName = IO.Path.Combine(Globals.GlobalSettings.UserOptions.TelmateOrderCopyFolder, modMisc.DateNow.ToString("MMddyyyyHHmm") & CWSOrder.resident_key.PadLeft(12, "0") & ".csv")
         MyBase._FileContents = POSummary
         MyBase.ExportFile(Nothing)
     End Sub
