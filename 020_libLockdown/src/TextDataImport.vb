@@ -162,7 +162,7 @@ Public Class TextDataImport
         ParseLine = ParseTextDataResidentLine(Line, LineNumber)
 
         ' A jail ID equal to zero throws and stops processing of this line.
-        If ParseLine.JailID <> 0 Then
+        If Val(ParseLine.JailID) <> 0 Then
 
             _Residents.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, ParseLine.JailID.Trim())
 
