@@ -131,11 +131,11 @@ Public Class ThrottledErrorEmailer
                 _LastError = Date.Now
                 _ErrorInProgress = True
                 ' Sends when the count is past StartThreshold and either the count is within the
-                ' first RateCount, or RateInterval has passed since a previous send. With the
-                ' defaults (0, 1, 10 minutes), the first error sends at once. Later errors then
-                ' wait until one arrives more than 10 minutes after the last send.
+                ' first RateCount, or RateInterval has passed since a previous send (or no send has
+                ' succeeded yet). With the defaults (0, 1, 10 minutes), the first error sends at once.
+                ' Later errors then wait until one arrives more than 10 minutes after the last send.
                 If _MessageCount > _StartThreshold AndAlso
-                        (_MessageCount <= _RateCount OrElse (_LastMessageSent <> #1/1/1900# AndAlso Date.Now.Subtract(_LastMessageSent) > _RateInterval)) Then
+                        (_MessageCount <= _RateCount OrElse Date.Now.Subtract(_LastMessageSent) > _RateInterval) Then
                     Dim LI = ServiceWrappers.GetAlvoZaKioskService
                     Try
                         LI.TFNotification(GlobalSettings.UserOptions.AlvoZaKioskServiceToken(""), ErrorEmailAddress, _ErrorSubject, _Messages.ToString())
@@ -159,21 +159,22 @@ Public Class ThrottledErrorEmailer
         Try
             ' Needs both an open error episode and ClearInterval elapsed since the last error.
             ' With the 5-minute default, the notice comes 5 to 6 minutes after the last error.
-            If _ErrorInProgress AndAlso Date.Now.Subtract(_LastError) > _ClearInterval AndAlso _LastError <> #1/1/1900# Then
+            Dim ErrorTime As Date
+            SyncLock Me
+                If Not (_ErrorInProgress AndAlso Date.Now.Subtract(_LastError) > _ClearInterval AndAlso _LastError <> #1/1/1900#) Then
+                    Return
+                End If
                 _ErrorInProgress = False
-                Dim ErrorTime As Date
-                SyncLock Me
-                    ' Resetting the count makes the next error episode go through StartThreshold
-                    ' and RateCount again.
-                    _MessageCount = 0
-                    _Messages = New StringBuilder
-                    ErrorTime = _LastError
-                End SyncLock
-
-                Dim LI = ServiceWrappers.GetAlvoZaKioskService
-                LI.TFNotification(_ServiceToken, ErrorEmailAddress, "CLEARED: " + _ErrorSubject, "No errors since " + ErrorTime.ToString())
+                ' Resetting the count makes the next error episode go through StartThreshold
+                ' and RateCount again.
+                _MessageCount = 0
+                _Messages = New StringBuilder
+                ErrorTime = _LastError
                 _Timer.Stop()
-            End If
+            End SyncLock
+
+            Dim LI = ServiceWrappers.GetAlvoZaKioskService
+            LI.TFNotification(_ServiceToken, ErrorEmailAddress, "CLEARED: " + _ErrorSubject, "No errors since " + ErrorTime.ToString())
         Catch ex As Exception
             EventLogEntry(Me.GetType(), "Error in emailer cleanup timer: " + ex.ToString(), EventLogType.Error)
         End Try
