@@ -30,7 +30,7 @@ Public Class TiberonIO
         E.Location3 = _Line.Cell.Trim()
         E.Location4 = _Line.Bed.Trim()
         E.EntityGroup = FinancialEntity.EntityGroupEnum.Resident
-        If IsDate(_Line.DOB) Then E.Birthday = _Line.DOB
+        If _Line.DOB <> Date.MinValue Then E.Birthday = _Line.DOB
         ' Only codes 1 to 5 are mapped. Any other or non-numeric value leaves the existing
         ' EthnicCode unchanged.
         If IsNumeric(_Line.EthnicGroup) Then
