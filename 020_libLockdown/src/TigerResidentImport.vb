@@ -67,7 +67,7 @@ Public Class TigerResidentImport
         Resident.PrivilegeLevel = 5
         Resident.Location1 = ImportLine.Location.Trim
         Resident.ResidentIDString = ImportLine.InmateID.Trim
-        If IsDate(ImportLine.BookinDate) Then Resident.BookInDate = ImportLine.BookinDate
+        If ImportLine.BookinDate <> Date.MinValue Then Resident.BookInDate = ImportLine.BookinDate
 
         Balance = ImportLine.Balance
         If Resident.IsNew Then
