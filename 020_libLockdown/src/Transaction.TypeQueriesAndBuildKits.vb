@@ -78,7 +78,7 @@ Partial Public Class Transaction
         Transaction.TransactionType.CloseEntityReissue, Transaction.TransactionType.CloseChildAccountReissue, _
         Transaction.TransactionType.BalanceForwardReissue, Transaction.TransactionType.AccountingAdjustmentReissue, _
         Transaction.TransactionType.ResidentReleaseReissue, Transaction.TransactionType.CashDisbursementReissue, _
-        Transaction.TransactionType.InvoiceReissue _
+        Transaction.TransactionType.InvoiceReissue, Transaction.TransactionType.FundSweepReissue _
         : value = True
 
         End Select
@@ -134,7 +134,7 @@ Partial Public Class Transaction
         ' exists, and a reissue type maps to the same void type as its base. For example, Check
         ' and CheckReissue both give CheckVoid, and CheckVoid gives CheckReissue.
         Select Case Me.Type
-        Case TransactionType.AccountingAdjustment
+        Case TransactionType.AccountingAdjustment, TransactionType.AccountingAdjustmentReissue
             Return TransactionType.AccountingAdjustmentVoid
         Case TransactionType.Add, TransactionType.AddReissue
             Return TransactionType.AddVoid
