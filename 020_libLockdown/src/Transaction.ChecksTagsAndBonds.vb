@@ -319,18 +319,18 @@ Partial Public Class Transaction
             B.DBFind(True, TransactionList.DBFindEnum.TransactionByID, TransactionID)
             Bond = B.Item(0)
             ' For a bondsman-paid bond the principal is already settled, so whether the bond is
-            ' cleared depends only on the new fee being zero.
+            ' cleared depends only on the new fee being zero and the second fee being fully collected.
             If Detail.BondStatus = TransactionDetail.BondStatuses.BondsmanPay Then
-                If NewAmount = 0 Then
+                If NewAmount = 0 AndAlso Detail.SecondBondFeeAmount - Detail.SecondBondFeeCollected = 0 Then
                     Bond.IsCleared = True
                 Else
                     Bond.IsCleared = False
                 End If
             Else
-                ' A zero fee clears the bond only when its principal is fully collected. A nonzero
-                ' fee reopens a cleared bond as Unpaid.
+                ' A zero fee clears the bond only when its principal and the second fee are fully
+                ' collected. A nonzero fee reopens a cleared bond as Unpaid.
                 If NewAmount = 0 Then
-                    If WriteAmount = ClrAmount Then
+                    If WriteAmount = ClrAmount AndAlso Detail.SecondBondFeeAmount - Detail.SecondBondFeeCollected = 0 Then
                         Bond.IsCleared = True
                         Detail.BondStatus = TransactionDetail.BondStatuses.PaidAtFacility
                     End If
@@ -381,14 +381,14 @@ Partial Public Class Transaction
             B.DBFind(True, TransactionList.DBFindEnum.TransactionByID, TransactionID)
             Bond = B.Item(0)
             If Detail.BondStatus = TransactionDetail.BondStatuses.BondsmanPay Then
-                If NewAmount = 0 Then
+                If NewAmount = 0 AndAlso Detail.BondFeeAmount - Detail.BondFeeCollected = 0 Then
                     Bond.IsCleared = True
                 Else
                     Bond.IsCleared = False
                 End If
             Else
                 If NewAmount = 0 Then
-                    If WriteAmount = ClrAmount Then
+                    If WriteAmount = ClrAmount AndAlso Detail.BondFeeAmount - Detail.BondFeeCollected = 0 Then
                         Bond.IsCleared = True
                         Detail.BondStatus = TransactionDetail.BondStatuses.PaidAtFacility
                     End If
@@ -598,7 +598,7 @@ Partial Public Class Transaction
         Try
             Globals.GlobalSettings.Database.JoinTransaction()
             BondDetail.DBUpdate()
-            BondsmanPayment.DBUpdate()
+            BondsmanPayment.DBNew()
             DBUpdate()
 
             ' Posting happens after all three records are saved, inside the same database
@@ -749,7 +749,7 @@ Partial Public Class Transaction
                                         Exit For
                                     End If
                                     If (remainingMount > entitylist.Item(0).GetResidentAccountBalance(Account.SubAccountKey, Account.BankAccountID)) Then
-                                        remainingTotal = entitylist.Item(0).GetPrimaryAccountBalance(Account.BankAccountID)
+                                        remainingTotal = entitylist.Item(0).GetResidentAccountBalance(Account.SubAccountKey, Account.BankAccountID)
                                     Else
                                         remainingTotal = remainingMount
                                     End If
