@@ -106,7 +106,7 @@ Partial Public Class Transaction
                         If els(0).EntityID <> EntityID Then
                             sReturn &= " PAID FROM " & els(0).DisplayName
                         End If
-                        If els(1).EntityID <> EntityID Then
+                        If els.Count > 1 AndAlso els(1).EntityID <> EntityID Then
                             sReturn &= " TO " & els(1).DisplayName
                         End If
                         sReturn &= " : " & Me.CommentOrig
@@ -182,7 +182,7 @@ Partial Public Class Transaction
                         If els(0).EntityID <> EntityID Then
                             sReturn &= " WRITEOFF FROM " & els(0).DisplayName
                         End If
-                        If els(1).EntityID <> EntityID Then
+                        If els.Count > 1 AndAlso els(1).EntityID <> EntityID Then
                             sReturn &= " TO " & els(1).DisplayName
                         End If
                         sReturn &= " : " & Me.CommentOrig
