@@ -631,7 +631,7 @@ Partial Public Class Transaction
             LongType = "Resident Merge"
          Case TransactionType.ResidentMergeVoid
             DisplayString = "ResMergeV"
-            LongType = "Resident Merge"
+            LongType = "Resident Merge Void"
 
          Case TransactionType.CollectAllowanceAdd
             DisplayString = "Collect"
