@@ -154,8 +154,9 @@ Partial Public Class Transaction
 
         'get THIS check first, so we can compare the voided status of the the
         'checknumber of this check to the voided status of the checknumbers of other checks
-        For Each ThisTrans In CheckTList
-            If ThisTrans.TransactionID = SkipTransactionID Then
+        For Each FoundTrans As Transaction In CheckTList
+            If FoundTrans.TransactionID = SkipTransactionID Then
+                ThisTrans = FoundTrans
                 Exit For
             End If
         Next
@@ -172,7 +173,7 @@ Partial Public Class Transaction
                     ' On a reissue, a matching check blocks the number only when neither it
                     ' nor this check is voided. A voided earlier check frees its number for
                     ' reuse.
-                    If theT.IsVoided = False And ThisTrans.IsVoided = False Then Return False
+                    If theT.IsVoided = False AndAlso (ThisTrans Is Nothing OrElse ThisTrans.IsVoided = False) Then Return False
                 Else
                     'But if this transaction is not a reissue,
                     'does not have the same transaction ID as the one submitted to validation,
