@@ -645,13 +645,15 @@ Partial Public Class Transaction
     Public Function DebtTransferCombo(ByVal TransactionList As TransactionList, ByVal DebtCollectionAgency As FinancialEntity, ByVal ResidentList As FinancialEntityList) As Long
         GlobalSettings.LoadCustomerSites()
         Dim o_AccountList As AccountList
+        ' A non-empty cache means another transfer is already using it, so this run refuses to
+        ' share it.
+        If GlobalSettings.UserOptions.InvoiceAccountCache = True Then
+            If GlobalSettings.AccountCache IsNot Nothing Then
+                Throw New ApplicationException("AccountCache Concurrency problem.")
+            End If
+        End If
         Try
-            ' A non-empty cache means another transfer is already using it, so this run refuses to
-            ' share it.
             If GlobalSettings.UserOptions.InvoiceAccountCache = True Then
-                If GlobalSettings.AccountCache IsNot Nothing Then
-                    Throw New ApplicationException("AccountCache Concurrency problem.")
-                End If
                 o_AccountList = New AccountList
                 ' All accounts are loaded once and served from the cache during the transfers.
                 ' After commit they are saved in one DBUpdate, with reload turned off.
