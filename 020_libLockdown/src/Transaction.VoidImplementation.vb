@@ -198,6 +198,7 @@ Partial Public Class Transaction
                                 If BookingDetails IsNot Nothing Then
                                     If BookingDetails.Count > 0 Then
                                         BookingDetails.Item(0).BookingID = AmendReturnEnt.BookingID.Trim
+                                        BookingDetails.Item(0).DBUpdate()
                                     Else
                                         ' Creates a detail row for the void transaction when none
                                         ' exists yet.
