@@ -597,17 +597,17 @@ Partial Public Class Transaction
                                 ' current credit's detail.
                                 tdl.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, t.TransactionID)
                                 If tdl.Count > 0 Then
-                                    ' Each re-applied credit keeps the old write amount and tax
-                                    ' credit amount but uses the DateWritten and DatePosted passed
-                                    ' in.
+                                    ' Each re-applied credit keeps the old write amount, tax
+                                    ' credit amount, DateWritten and DatePosted of the original
+                                    ' credit.
                                     t1.BillCredit(t1, _
                                         VoidTrans, _
                                         t.WriteAmount, _
                                         tdl.Item(0).TaxCreditAmount, _
                                         "REPROCESSING OF " & tdl.Item(0).TransactionID & " DUE TO VOID: " & t.CommentOrig, _
                                         CInt(t.InvoiceID), _
-                                        DateWritten, _
-                                        DatePosted, _
+                                        t.DateWritten, _
+                                        t.DatePosted, _
                                         "", _
                                         True, _
                                         False)
