@@ -487,7 +487,7 @@ Partial Public Class Transaction
                    TransactionType.InventoryAdjustVoid, TransactionType.InventoryAdjustItemVoid,
                     TransactionType.PurchaseOrderVoid, TransactionType.PurchaseOrderItemVoid,
                     TransactionType.POReceiptVoid, TransactionType.POReceiptItemVoid,
-                    TransactionType.InventoryCredit, TransactionType.InventoryReceiptItem,
+                    TransactionType.InventoryCredit, TransactionType.InventoryReceiptItemVoid,
                     TransactionType.PurchaseOrderCancel, TransactionType.PurchaseOrderCancelItem,
                     TransactionType.InventoryBackorderVoid, TransactionType.InventoryBackorderItemVoid,
                     TransactionType.InventoryBackorderFill, TransactionType.InventoryBackorderFillItem,
