@@ -1066,7 +1066,7 @@ Public Class TransactionDetail
     'Has at least one bill
     Public Function HasBills() As Boolean
         ' Only counts above zero register, so a negative count is treated like zero.
-        Return Qty1 > 0 OrElse Qty5 > 0 OrElse Qty10 > 0 OrElse Qty20 > 0 OrElse Qty50 > 0 OrElse Qty100 > 0
+        Return Qty1 > 0 OrElse Qty2 > 0 OrElse Qty5 > 0 OrElse Qty10 > 0 OrElse Qty20 > 0 OrElse Qty50 > 0 OrElse Qty100 > 0
     End Function
 
 
