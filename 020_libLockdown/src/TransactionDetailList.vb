@@ -124,7 +124,7 @@ Public Class TransactionDetailList
       Case DBFindEnum.ByTransactionMoneyCountID
         ' The join makes the Transactions columns available to the select parameter that follows.
         db.AddJoinParameter("TransactionDetails.TransactionID", "Transactions.TransactionID")
-        db.AddSelectParameter("Transaction.MoneyCountID", Value)
+        db.AddSelectParameter("Transactions.MoneyCountID", Value)
         db.DBSelectQuery(ClearRecords, _ds, da)
       Case DBFindEnum.ByForfeitureID
         db.AddSelectParameter("ForfeitureID", Value)
@@ -448,12 +448,13 @@ Public Class TransactionDetailList
     For Each row In _table.Rows
       If row.TransactionDetailID = value.TransactionDetailID Then
         ' DataRowCollection.Remove takes the row out of the table instead of marking it deleted,
-        ' so an update through the adapter sends no delete for it. Exit For stops the loop at once
-        ' after the collection has changed.
+        ' so an update through the adapter sends no delete for it. Return True leaves the loop at
+        ' once after the collection has changed.
         _table.Rows.Remove(row)
-        Exit For
+        Return True
       End If
     Next row
+    Return False
   End Function
 
   Public Overrides Function GetEnumerator() As System.Collections.Generic.IEnumerator(Of TransactionDetail)
