@@ -524,9 +524,10 @@ Public Class TransactionDupeProtectionList
         ' Only the first row with that ID is removed. Exit For must follow, because the row
         ' collection cannot be changed while For Each walks it.
         _table.Rows.Remove(row)
-        Exit For
+        Return True
       End If
     Next row
+    Return False
   End Function
 
 #End Region
