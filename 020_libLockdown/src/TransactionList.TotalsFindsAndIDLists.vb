@@ -212,10 +212,10 @@ Partial Public Class TransactionList
                 Next
                 'Determine how much each bill gets
                 AmountPerBill = Math.Floor((TotalAmountToPay - AmountPaid) / BillsToPay)
-                AmountRemainder = TotalAmountToPay Mod BillsToPay
+                AmountRemainder = (TotalAmountToPay - AmountPaid) Mod BillsToPay
                 ' When fewer cents remain than there are open bills, the share floors to 0 and the
                 ' whole remainder goes to the first open bill.
-                If AmountPerBill = 0 And AmountPaid <> TotalAmountToPay Then AmountRemainder += (TotalAmountToPay - AmountPaid)
+                If AmountPerBill = 0 And AmountPaid <> TotalAmountToPay Then AmountRemainder = (TotalAmountToPay - AmountPaid)
                 For Each trans In Me
                     If AmountPaid < TotalAmountToPay Then
                         If trans.WriteAmount <> trans.ClrAmount Then
@@ -313,16 +313,16 @@ Partial Public Class TransactionList
                     ' The totals and dates are passed ByRef and keep accumulating across all money
                     ' counts, giving one breakdown for the whole deposit.
                     clsMoneyCountTrans.CashDrawerTotals(lngTotalCash, lngTotalChecks, lngTotalMoneyOrders, lngTotalOther, dteMinDate, dteMaxDate)
-                End If
 
-                'Find all unique cash drawers that we are depositing
-                For Each cash In cashList
-                    If cash.CashDrawerID = trans.CashDrawerID Then
-                        If Not listCashDrawers.Contains(cash) Then
-                            listCashDrawers.Add(cash)
+                    'Find all unique cash drawers that we are depositing
+                    For Each cash In cashList
+                        If cash.CashDrawerID = trans.CashDrawerID Then
+                            If Not listCashDrawers.Contains(cash) Then
+                                listCashDrawers.Add(cash)
+                            End If
                         End If
-                    End If
-                Next
+                    Next
+                End If
             Next
 
             For Each cash In listCashDrawers
@@ -366,7 +366,9 @@ Partial Public Class TransactionList
 
             ' DateDiff by day compares calendar dates. Counts from a single day therefore read
             ' "received on" with the earliest timestamp.
-            If DateDiff(DateInterval.Day, dteMinDate, dteMaxDate) = 0 Then
+            If dteMaxDate < dteMinDate Then
+                DateDescription = String.Empty
+            ElseIf DateDiff(DateInterval.Day, dteMinDate, dteMaxDate) = 0 Then
                 DateDescription = " received on " & dteMinDate.ToString
             Else
                 DateDescription = " received between " & dteMinDate.ToString & " and " & dteMaxDate.ToString
@@ -634,7 +636,7 @@ Partial Public Class TransactionList
             Dim strBuild As String = BuildOrigTransactionIDList(TransArray, strSetRestriction.ToString)
 
             If i > 0 Then strSetRestriction.Append(" AND ") Else strSetRestriction.Append(" ")
-            strSetRestriction.Append("TransactionID NOT IN " & strBuild)
+            strSetRestriction.Append("OrigTransactionID NOT IN " & strBuild)
 
             strTemp(i) = strBuild
         Next
@@ -642,7 +644,7 @@ Partial Public Class TransactionList
         Return strTemp
     End Function
     Public Function BuildGUIDReferenceList() As String
-        Dim strTemp As String = "(-1"
+        Dim strTemp As String = "('-1'"
         Dim trans As Transaction
 
         For Each trans In Me
@@ -668,7 +670,7 @@ Partial Public Class TransactionList
         Return FilledArray
     End Function
     Private Function BuildGUIDReferenceList(ByRef TransArray As ArrayList, ByVal FilterString As String) As String
-        Dim strTemp As String = "(-1"
+        Dim strTemp As String = "('-1'"
         Dim trans As Transaction
         Dim cnt As Integer = 0
 
