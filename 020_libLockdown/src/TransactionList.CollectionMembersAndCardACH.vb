@@ -170,6 +170,7 @@ Partial Public Class TransactionList
         For Each row In _table.Rows
             If row.TransactionID = value.TransactionID Then
                 _table.Rows.Remove(row)
+                Removed = True
                 Exit For
             End If
         Next
