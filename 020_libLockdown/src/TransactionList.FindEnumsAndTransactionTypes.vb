@@ -731,7 +731,7 @@ Public Class TransactionTypesList
     Public Function Find(ByVal TransactionID As Long) As TransactionType
 
         Dim rowselect() As dsTransactionTypes.TransactionTypesRow
-        rowselect = DirectCast(_table.Select("TransactionID = " & TransactionID.ToString), dsTransactionTypes.TransactionTypesRow())
+        rowselect = DirectCast(_table.Select("TransactionTypeID = " & TransactionID.ToString), dsTransactionTypes.TransactionTypesRow())
         ' GetUpperBound(0) is -1 for no match, 0 for one match, and 1 or more for two or more. So
         ' this throws only on duplicates, and the next line returns Nothing when nothing matched.
         If rowselect.GetUpperBound(0) > 0 Then Throw New Exception("Multiple TransactionTypes found with the same identifiers.")
@@ -815,9 +815,11 @@ Public Class TransactionTypesList
         For Each row As dsTransactionTypes.TransactionTypesRow In _table.Rows()
             If row.TransactionTypeID = value.TransactionTypeID Then
                 _table.Rows.Remove(row)
+                Return True
                 Exit For
             End If
         Next
+        Return False
 
     End Function
 
