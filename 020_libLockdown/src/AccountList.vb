@@ -1196,8 +1196,11 @@ Public Class AccountList
             ' shared TableAdapters and serves every other query on Accounts, so leaving c in
             ' place would change what those queries select.
             da.SelectCommand = c
-            da.Fill(_ds)
-            da.SelectCommand = daz
+            Try
+                da.Fill(_ds)
+            Finally
+                da.SelectCommand = daz
+            End Try
 
         Else
             'Search the working cache instead of the DB.

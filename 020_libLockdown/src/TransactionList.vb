@@ -246,8 +246,11 @@ Partial Public Class TransactionList
         ' and put back right after, so later queries on the same adapter run the unfiltered text
         ' again.
         DbAdptr.SelectCommand = Cmd
-        DbAdptr.Fill(_ds)
-        DbAdptr.SelectCommand = SelectCmd
+        Try
+            DbAdptr.Fill(_ds)
+        Finally
+            DbAdptr.SelectCommand = SelectCmd
+        End Try
     End Function
 
     ''' <summary>
