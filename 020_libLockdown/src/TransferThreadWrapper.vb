@@ -294,11 +294,11 @@ Public Class TransferThreadWrapper
                     ' going by web service are kept only with a non-empty WebPackEmailCode. A
                     ' Nothing Code or email code throws here and is handled by the per-detail
                     ' Catch.
-                    If webserv.FileTransferMethod = WebServices.FileTransferMethodEnum.LOFTS Or d.WebserviceFileTransfer = False Then
+                    If _FileTransferMethod = WebServices.FileTransferMethodEnum.LOFTS Or d.WebserviceFileTransfer = False Then
                         If d.Code.Length <= 0 Then
                             Continue For
                         End If
-                    ElseIf webserv.FileTransferMethod <> WebServices.FileTransferMethodEnum.Webservice OrElse d.WebPackEmailCode.Length <= 0 Then
+                    ElseIf _FileTransferMethod <> WebServices.FileTransferMethodEnum.Webservice OrElse d.WebPackEmailCode.Length <= 0 Then
                         Continue For
                     End If
 
@@ -505,7 +505,7 @@ Public Class TransferThreadWrapper
             Dim file As String
             files = web.GetFileList()
         Catch ex As Exception
-
+            RaiseEvent TransferComplete(False, ex.Message, _LastTransferDate)
         End Try
     End Sub
     ''' <summary>
