@@ -211,9 +211,9 @@ Partial Public Class UnitTest
     End Function
     Private Function FindEntity(ByVal EntityID As String, Optional ByVal SkipLogging As Boolean = False) As FinancialEntity
         ' Passes 0 as BookingID. Because "0" is numeric, the ResidentIDString lookup runs in
-        ' booking-ID mode. If that lookup fails and RequireBookingID is set, the name search uses
-        ' "0" rather than EntityID.
-        Return FindEntity(EntityID, 0, SkipLogging)
+        ' booking-ID mode. If nothing is found, the search is repeated with EntityID as BookingID
+        ' so the name search uses EntityID.
+        Return If(FindEntity(EntityID, 0, True), FindEntity(EntityID, EntityID, SkipLogging))
     End Function
 
     Private Function FindEntity(ByVal EntityID As String, ByVal BookingID As String, Optional ByVal SkipLogging As Boolean = False) As FinancialEntity
@@ -376,8 +376,8 @@ Partial Public Class UnitTest
             myAmountList.Clear()
             myEntities.Clear()
             Dim lastItem As Integer = 0
-            Dim sBal As Long = 0
-            Dim psBal As Long = 0
+            Dim sBal As Double = 0
+            Dim psBal As Double = 0
 
             If Globals.GlobalSettings.UserOptions.DisplayBookingID() AndAlso Globals.GlobalSettings.UserOptions.RequireBookingID() Then
                 myEntities.DBFind(True, FinancialEntityList.DBFindEnum.SSNAdvanced, sTokens(1).Trim)
@@ -407,10 +407,9 @@ Partial Public Class UnitTest
                                 If i < 3 Then
                                     If myAccount.SubAccountKey = 2 Then
                                         i = 1
-                                        ' sBal and psBal are Long, so the dollar value is rounded
-                                        ' to a whole number. A balance of 1250 cents gives 12.5,
-                                        ' which is stored as 12 under round-half-to-even. The
-                                        ' token caps below compare against this rounded value.
+                                        ' sBal and psBal are Double, so the dollar value keeps
+                                        ' its cents. A balance of 1250 cents gives 12.5. The
+                                        ' token caps below compare against this value.
                                         sBal = myAccount.Balance / 100
                                     Else
                                         i = 2
