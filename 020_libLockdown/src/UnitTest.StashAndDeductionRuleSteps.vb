@@ -28,6 +28,7 @@ Partial Public Class UnitTest
                     nCashDrawerID = cdList.Item(0).CashDrawerID
                 Else
                     LogSuccess(False, "Could not find Cash Drawer with name " & sTokens(4))
+                    Exit Function
                 End If
             End If
             tgList.DBFind2(TransactionGroupList.DBFindEnum.ByTypeCashDrawerID, sTokens(3), nCashDrawerID)
@@ -78,6 +79,7 @@ Partial Public Class UnitTest
                     nCashDrawerID = cdList.Item(0).CashDrawerID
                 Else
                     LogSuccess(False, "Could not find Cash Drawer with name " & sTokens(4))
+                    Exit Function
                 End If
             End If
             ' Unlike the unstash check, this lookup also filters by creation date and active
@@ -177,6 +179,7 @@ Partial Public Class UnitTest
             tList.DBFind(True, TransactionList.DBFindEnum.TransactionByGUIDReference, sTokens(3))
             If tList.Count < 1 Then
                 LogSuccess(False, "Transaction does not exist.")
+                Exit Function
             End If
             tObject = tList.Item(0)
 
@@ -190,11 +193,13 @@ Partial Public Class UnitTest
                     tgList.DBFind3(TransactionGroupList.DBFindEnum.ByTypeCashDrawerIDDateCreatedAndActive, 1, cdList.Item(0).CashDrawerID, sTokens(1))
                 Else
                     LogSuccess(False, "Could not find Cash Drawer with name " & sTokens(2))
+                    Exit Function
                 End If
             End If
 
             If tgList.Count < 1 Then
                 LogSuccess(False, "Can't find Transaction Group.")
+                Exit Function
             End If
             Dim tgObj As TransactionGroup = tgList.Item(0)
             TransactionGroup.AddTransactionToStash(tgObj.TransactionGroupID, tObject)
@@ -214,6 +219,7 @@ Partial Public Class UnitTest
             tList.DBFind(True, TransactionList.DBFindEnum.TransactionByGUIDReference, sTokens(3))
             If tList.Count < 1 Then
                 LogSuccess(False, "Transaction does not exist.")
+                Exit Function
             End If
             tObject = tList.Item(0)
 
@@ -226,11 +232,13 @@ Partial Public Class UnitTest
                     tgList.DBFind3(TransactionGroupList.DBFindEnum.ByTypeCashDrawerIDDateCreatedAndActive, 1, cdList.Item(0).CashDrawerID, sTokens(1))
                 Else
                     LogSuccess(False, "Could not find Cash Drawer with name " & sTokens(2))
+                    Exit Function
                 End If
             End If
 
             If tgList.Count < 1 Then
                 LogSuccess(False, "Can't find Transaction Group.")
+                Exit Function
             End If
             Dim tgObj As TransactionGroup = tgList.Item(0)
             TransactionGroup.MoveTransactionToStash(tgObj.TransactionGroupID, tObject)
@@ -250,6 +258,7 @@ Partial Public Class UnitTest
             tList.DBFind(True, TransactionList.DBFindEnum.TransactionByGUIDReference, sTokens(1))
             If tList.Count < 1 Then
                 LogSuccess(False, "Transaction does not exist.")
+                Exit Function
             End If
             tObject = tList.Item(0)
 
@@ -258,6 +267,7 @@ Partial Public Class UnitTest
 
             If tgList.Count < 1 Then
                 LogSuccess(False, "Can't find Transaction Group.")
+                Exit Function
             End If
             Dim tgObj As TransactionGroup = tgList.Item(0)
             TransactionGroup.RemoveTransactionFromStash(tObject)
@@ -304,6 +314,7 @@ Partial Public Class UnitTest
             tList.DBFind(True, TransactionList.DBFindEnum.TransactionByGUIDReference, sTokens(1))
             If tList.Count < 1 Then
                 LogSuccess(False, "Transaction does not exist.")
+                Exit Function
             End If
             tObject = tList.Item(0)
 
@@ -311,6 +322,7 @@ Partial Public Class UnitTest
 
             If tgList.Count < 1 Then
                 LogSuccess(False, "Can't find Transaction Group.")
+                Exit Function
             End If
             Dim tgObj As TransactionGroup = tgList.Item(0)
             TransactionGroup.VoidTransactionInStash(tObject, sTokens(2))
