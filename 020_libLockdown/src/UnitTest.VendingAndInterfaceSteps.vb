@@ -760,7 +760,7 @@ Partial Public Class UnitTest
                 End If
 
                 'Check amount
-                If tBondEntry.WriteAmount <> Integer.Parse(sTokens(3)) Then
+                If tBondEntry.WriteAmount <> Decimal.Parse(sTokens(3)) * 100 Then
                     LogSuccess(False, $"Amount was incorrect for bond {tdBondDetail.ArrestNumber}. Got {tBondEntry.WriteAmount.ToString}, Expected {sTokens(3)}")
                     Return
                 End If
@@ -907,6 +907,8 @@ Partial Public Class UnitTest
                         t.LoadDetail()
                         If t.Detail.IsExported Then
                             LogSuccess(True, "")
+                        Else
+                            LogSuccess(False, "Original transaction was not marked exported for check number: " & sTokens(1).ToString())
                         End If
                     Else
                         LogSuccess(False, "Check " & t.CheckNumber & " had no accessible detail.")
