@@ -337,6 +337,7 @@ Partial Public Class UnitTest
         Dim xmlStringReader As XmlReader
 
         xmlStringReader = XmlReader.Create(schemaPath)
+        Try
 
         Dim xmlDoc As System.Xml.XmlDocument = New XmlDocument
 
@@ -361,7 +362,10 @@ Partial Public Class UnitTest
             Throw New Exception(validationErrors)
         End If
 
-        validationErrors = ""
+        Finally
+            validationErrors = ""
+            xmlStringReader.Close()
+        End Try
 
         Return returnValue
     End Function
@@ -408,10 +412,10 @@ Partial Public Class UnitTest
                 If expectedBalance = resultBalance Then
                     LogSuccess(True)
                 Else
-                    LogSuccess(False, String.Format("Result balance '{0}' does not match expected result balance '{1}'", expectedBalance, resultBalance))
+                    LogSuccess(False, String.Format("Result balance '{0}' does not match expected result balance '{1}'", resultBalance, expectedBalance))
                 End If
             Else
-                LogSuccess(False, String.Format("Result name '{0}' does not match expected result name '{1}'", expectedHolderName, resultName))
+                LogSuccess(False, String.Format("Result name '{0}' does not match expected result name '{1}'", resultName, expectedHolderName))
             End If
 
         Catch ex As Exception
