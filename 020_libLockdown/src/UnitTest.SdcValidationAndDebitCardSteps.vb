@@ -18,8 +18,8 @@ Imports CultureInfo = System.Globalization.CultureInfo
 Partial Public Class UnitTest : Implements IDisposable
 
     ''' <summary>
-    ''' The first failed check throws, so later checks do not run. Nothing is logged when every
-    ''' check passes, only on failure.
+    ''' The first failed check throws, so later checks do not run. Success is logged when every
+    ''' check passes, and failure is logged otherwise.
     ''' </summary>
     Private Sub TestSdcValidations()
         Try
@@ -331,6 +331,8 @@ Partial Public Class UnitTest : Implements IDisposable
             If FormatNumber(1.23, 2) <> "1.23" Then
                 Throw New Exception("FormatNumber did not output 1.23")
             End If
+
+            LogSuccess(True, "")
 
         Catch ex As Exception
             LogSuccess(False, ex.Message)
