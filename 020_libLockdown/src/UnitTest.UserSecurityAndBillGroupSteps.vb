@@ -483,6 +483,7 @@ Partial Public Class UnitTest
                                              sTokens(7),
                                              0
                                              )
+            LogSuccess(True, "")
         Catch ex As Exception
             LogSuccess(False, "Pay Group Failed: " & ex.Message)
         End Try
@@ -573,6 +574,7 @@ Partial Public Class UnitTest
                 rList.Item(0).IsActiveFriday = sTokens(7)
                 rList.Item(0).IsActiveSaturday = sTokens(8)
                 rList.Item(0).DBUpdate(Nothing)
+                LogSuccess(True, "")
             Else
                 LogSuccess(False, "Could not find restriction with name " & sTokens(1))
             End If
