@@ -322,7 +322,7 @@ Partial Public Class UnitTest
             ' Credit authorization defaults to True unless a sixth token is given.
             If sTokens.Length > 5 Then bAuthorizeCredit = sTokens(5)
 
-            If oSeller IsNot Nothing Or oBuyer IsNot Nothing Then
+            If oSeller IsNot Nothing AndAlso oBuyer IsNot Nothing Then
                 ' Only the seller's unposted preorders are loaded, so the new preorder is added
                 ' next to them.
                 oPreorderList.DBFind(True, PreorderList.DBFindEnum.EntityUnposted, oSeller.EntityID)
@@ -364,7 +364,7 @@ Partial Public Class UnitTest
             Dim oSeller = FindEntity(sTokens(1), False)
             Dim oBuyer = FindEntity(sTokens(2), False)
 
-            If oSeller IsNot Nothing Or oBuyer IsNot Nothing Then
+            If oSeller IsNot Nothing AndAlso oBuyer IsNot Nothing Then
                 ' When token 5 is True, the check covers posted preorders created before now. The
                 ' 2 ms margin includes a preorder stamped in the same instant. When False, it
                 ' covers the seller's unposted preorders, including web commissary ones.
@@ -553,6 +553,7 @@ Partial Public Class UnitTest
                         'to simulate release failure in the release transaction 
                         Globals.GlobalSettings.UserOptions.DebitDemoMode = True
                         Try
+                        Try
                             oSellingEntity.ReleaseResidentOrig(sTokens(2), _
                                 sTokens(4), sTokens(3), CLng(sTokens(5)), nPaymentOrderNumber, False, iPurchaseOrderNumber,
                                 0, CBool(sTokens(6)), sTokens(8), sTokens(9), sTokens(11), 0, 0,
@@ -587,7 +588,9 @@ Partial Public Class UnitTest
                                 Throw New Exception("A load has been found with no debit release.")
                             End If
                         End If
+                        Finally
                         Globals.GlobalSettings.UserOptions.DebitDemoMode = False
+                        End Try
 
                     End If
 
@@ -645,7 +648,7 @@ Partial Public Class UnitTest
                 oList.DBFind(True, TransactionList.DBFindEnum.MoneyCounts, 0)
             End If
 
-            If oList IsNot Nothing Then
+            If oList.Count > 0 Then
 
                 oList.BankDeposit(sTokens(2), sTokens(3), sTokens(4), sTokens(5))
                 LogSuccess(True)
