@@ -316,7 +316,7 @@ Partial Public Class UnitTest
             Dim balance As Integer = nvltl.GetAccountBalance(accountNumber)
             ' The dollar token is scaled to cents before comparing, e.g. "12.34" must equal a
             ' balance of 1234.
-            If sTokens(1) * 100 <> balance Then
+            If CLng(sTokens(1) * 100) <> balance Then
                 LogSuccess(False, "Balance is " & modMisc.MoneyFormat(balance) & " not " & modMisc.MoneyFormat(sTokens(1) * 100))
             Else
                 LogSuccess(True, "")
@@ -376,7 +376,7 @@ Partial Public Class UnitTest
                                 Throw New Exception("Account pair appears multiple times: Debit: " & debitAccounts(i) & " Credit: " & creditAccounts(i))
                             Else
                                 founds.Add(i)
-                                If DBToLong(dr.Item("WriteAmount")) <> sTokens(2) * 100 Then
+                                If DBToLong(dr.Item("WriteAmount")) <> CLng(sTokens(2) * 100) Then
                                     msg = msg & "Amount " & MoneyFormat(DBToLong(dr.Item("WriteAmount"))) &
                                                 " NOT " & MoneyFormat(sTokens(2) * 100) &
                                                 " With Account Pairs Debit: " & dr.Item("DebitAccount") & " Credit: " & dr.Item("CreditAccount")

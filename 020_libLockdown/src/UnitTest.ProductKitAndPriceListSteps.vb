@@ -309,7 +309,7 @@ Partial Public Class UnitTest
                 If Not oProduct.ShortDescription = sTokens(2) Then
                     LogSuccess(False, "ShortDescription: " & oProduct.ShortDescription & " NOT " & sTokens(2))
 
-                ElseIf Not oProduct.SalePrice = sTokens(3) * 100 Then
+                ElseIf Not oProduct.SalePrice = CLng(sTokens(3) * 100) Then
                     LogSuccess(False, "SalePrice: " & MoneyFormat(oProduct.SalePrice) & " NOT " & sTokens(3))
 
                 ElseIf Not oProduct.TaxRatePercent = sTokens(4) / 100 Then

@@ -412,23 +412,23 @@ Partial Public Class UnitTest
                 ' voided amounts, 15 end balance and 16 register end balance; index 8 is not read.
                 ' Only the first mismatch in this chain is logged. Script amounts are dollars
                 ' scaled to cents, so "125.50" is compared with 12550.
-                If Reconcile.StartBalanceStatement <> CDbl(sTokens(2)) * 100 Then
+                If Reconcile.StartBalanceStatement <> CLng(CDbl(sTokens(2)) * 100) Then
                     LogSuccess(False, "StartBalanceStatement " & MoneyFormat(Reconcile.StartBalanceStatement) & " NOT " & sTokens(2))
-                ElseIf Reconcile.AmountAdditions <> CDbl(sTokens(4)) * 100 Then
+                ElseIf Reconcile.AmountAdditions <> CLng(CDbl(sTokens(4)) * 100) Then
                     LogSuccess(False, "AmountAdditions " & MoneyFormat(Reconcile.AmountAdditions) & " NOT " & sTokens(4))
-                ElseIf Reconcile.AmountDeductions <> CDbl(sTokens(6)) * 100 Then
+                ElseIf Reconcile.AmountDeductions <> CLng(CDbl(sTokens(6)) * 100) Then
                     LogSuccess(False, "AmountDeductions " & MoneyFormat(Reconcile.AmountDeductions) & " NOT " & sTokens(6))
-                ElseIf Reconcile.ClearedCheckAmount <> CDbl(sTokens(9)) * 100 Then
+                ElseIf Reconcile.ClearedCheckAmount <> CLng(CDbl(sTokens(9)) * 100) Then
                     LogSuccess(False, "ClearedCheckAmount " & MoneyFormat(Reconcile.ClearedCheckAmount) & " NOT " & sTokens(9))
-                ElseIf Reconcile.ClearedDepositAmount <> CDbl(sTokens(11)) * 100 Then
+                ElseIf Reconcile.ClearedDepositAmount <> CLng(CDbl(sTokens(11)) * 100) Then
                     LogSuccess(False, "ClearedDepositAmount " & MoneyFormat(Reconcile.ClearedDepositAmount) & " NOT " & sTokens(11))
-                ElseIf Reconcile.OutstandingCheckAmount <> CDbl(sTokens(10)) * 100 Then
+                ElseIf Reconcile.OutstandingCheckAmount <> CLng(CDbl(sTokens(10)) * 100) Then
                     LogSuccess(False, "OutstandingCheckAmount " & MoneyFormat(Reconcile.OutstandingCheckAmount) & " NOT " & sTokens(10))
-                ElseIf Reconcile.OutstandingDepositAmount <> CDbl(sTokens(12)) * 100 Then
+                ElseIf Reconcile.OutstandingDepositAmount <> CLng(CDbl(sTokens(12)) * 100) Then
                     LogSuccess(False, "OutstandingDepositAmount " & MoneyFormat(Reconcile.OutstandingDepositAmount) & " NOT " & sTokens(12))
-                ElseIf Reconcile.VoidedChecksAmount <> CDbl(sTokens(13)) * 100 Then
+                ElseIf Reconcile.VoidedChecksAmount <> CLng(CDbl(sTokens(13)) * 100) Then
                     LogSuccess(False, "VoidedCheckAmount " & MoneyFormat(Reconcile.VoidedChecksAmount) & " NOT " & sTokens(13))
-                ElseIf Reconcile.VoidedDepositsAmount <> CDbl(sTokens(14)) * 100 Then
+                ElseIf Reconcile.VoidedDepositsAmount <> CLng(CDbl(sTokens(14)) * 100) Then
                     LogSuccess(False, "VoidedDepositAmount " & MoneyFormat(Reconcile.VoidedDepositsAmount) & " NOT " & sTokens(14))
                 ElseIf MoneyFormat(Reconcile.EndBalanceStatement) <> MoneyFormat(CLng(CDbl(sTokens(3)) * 100)) Then
                     LogSuccess(False, "EndBalanceStatement " & MoneyFormat(Reconcile.EndBalanceStatement) & " NOT " & sTokens(3))
@@ -572,7 +572,7 @@ Partial Public Class UnitTest
                 Drawer.AltFeesFeeEnabled = AltFeesFeeEnabled
 
                 If AltFeesFeeEnabled Then
-                    If sTokens.Length > 15 Then
+                    If sTokens.Length > 16 Then
 
                         ' Converting to Integer rounds the cent value, so "1.50" is stored as 150.
                         Dim AltFeesFee As Integer = CDbl(sTokens(15)) * 100

@@ -145,7 +145,7 @@ Partial Public Class UnitTest
                 End If
                 ' The token is scaled up by 100 to match the stored value. A token of "12.5" is
                 ' compared against 1250.
-                If tList(0).WriteAmount <> (sTokens(2) * 100) Then
+                If tList(0).WriteAmount <> CLng(sTokens(2) * 100) Then
                     LogSuccess(False, "Cash Drawer Amount: " & tList(0).WriteAmount & " Expected NOT " & sTokens(2))
                     Exit Function
                 End If
@@ -154,7 +154,7 @@ Partial Public Class UnitTest
                     LogSuccess(False, "Name: " & cdElement.Name & " CashDrawerID: " & cdElement.CashDrawerID & " Expected NOT " & sTokens(1))
                     Exit Function
                 End If
-                If tList(0).WriteAmount <> (sTokens(2) * 100) Then
+                If tList(0).WriteAmount <> CLng(sTokens(2) * 100) Then
                     LogSuccess(False, "Cash Drawer Amount: " & tList(0).WriteAmount & " Expected NOT " & sTokens(2))
                     Exit Function
                 End If
