@@ -151,7 +151,7 @@ Partial Public Class UnitTest
                 ' With no web tax token, or a zero one, the web rate copies the in-store rate. The
                 ' in-store rates above must therefore be set before these blocks run.
                 oProductPrice.WebTaxRate = oProductPrice.TaxRate
-                oProductPrice.WebTaxable = oProductPrice.WebTaxable
+                oProductPrice.WebTaxable = oProductPrice.IsTaxable
             End If
 
             If sTokens.Length > 12 AndAlso sTokens(12) > 0 Then
@@ -159,7 +159,7 @@ Partial Public Class UnitTest
                 oProductPrice.WebTaxable2 = True
             Else
                 oProductPrice.WebTaxRate2 = oProductPrice.TaxRate2
-                oProductPrice.WebTaxable2 = oProductPrice.WebTaxable2
+                oProductPrice.WebTaxable2 = oProductPrice.IsTaxable2
             End If
 
             If sTokens.Length > 13 AndAlso sTokens(13) > 0 Then
@@ -167,7 +167,7 @@ Partial Public Class UnitTest
                 oProductPrice.WebTaxable3 = True
             Else
                 oProductPrice.WebTaxRate3 = oProductPrice.TaxRate3
-                oProductPrice.WebTaxable3 = oProductPrice.WebTaxable3
+                oProductPrice.WebTaxable3 = oProductPrice.IsTaxable3
             End If
 
             If sTokens.Length > 14 AndAlso sTokens(14) > 0 Then
@@ -175,7 +175,7 @@ Partial Public Class UnitTest
                 oProductPrice.WebTaxable4 = True
             Else
                 oProductPrice.WebTaxRate4 = oProductPrice.TaxRate4
-                oProductPrice.WebTaxable4 = oProductPrice.WebTaxable4
+                oProductPrice.WebTaxable4 = oProductPrice.IsTaxable4
             End If
 
             ' The price entry is made active and in stock whatever the product's Active token
@@ -386,6 +386,8 @@ Partial Public Class UnitTest
             Else
                 oKitProduct.DBUpdate(Nothing)
             End If
+
+            LogSuccess(True, "")
 
         Catch ex As Exception
             LogSuccess(False, ex.Message)
