@@ -241,7 +241,7 @@ Partial Public Class UnitTest
                     If Not System.IO.Directory.Exists(FullFilePath(sTokens(3))) Then
                         System.IO.Directory.CreateDirectory(FullFilePath(sTokens(3)))
                     End If
-                    fiSource.CopyTo(FullFilePath(sTokens(3)) & "\" & fiSource.Name)
+                    fiSource.CopyTo(FullFilePath(sTokens(3)) & "\" & fiSource.Name, True)
                 End If
             Else
                 LogSuccess(True)
@@ -260,7 +260,7 @@ Partial Public Class UnitTest
                 If Not System.IO.Directory.Exists(FullFilePath(sTokens(3))) Then
                     System.IO.Directory.CreateDirectory(FullFilePath(sTokens(3)))
                 End If
-                fiSource.CopyTo(FullFilePath(sTokens(3)) & "\" & fiSource.Name)
+                fiSource.CopyTo(FullFilePath(sTokens(3)) & "\" & fiSource.Name, True)
             End If
         End Try
     End Sub
