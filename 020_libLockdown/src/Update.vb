@@ -33,6 +33,13 @@ Public MustInherit Class Update
 			binding.Security.Transport.ClientCredentialType = HttpClientCredentialType.None
 		End If
 		binding.MaxReceivedMessageSize = 2000000000L
+		If UpdateClient IsNot Nothing Then
+			Try
+				UpdateClient.Close()
+			Catch ex As Exception
+				UpdateClient.Abort()
+			End Try
+		End If
 		UpdateClient = New LockdownProxy.LockdownProxyServiceClient(binding, New EndpointAddress(String.Format("http{0}://{1}:{2}/proxy", If(UseHTTPS, "s", ""), GlobalSettings.UserOptions.LockdownProxyServerAddress(""), GlobalSettings.UserOptions.LockdownProxyServerPort(""))))
 
 	End Sub
@@ -177,6 +184,9 @@ Public MustInherit Class Update
 
 			If IO.Directory.Exists(directoryToPlaceUpdate) = True Then
 				Dim tmpPath As String = IO.Path.Combine(directoryToPlaceUpdate, "..", "tmp")
+				If IO.Directory.Exists(tmpPath) = True Then
+					IO.Directory.Delete(tmpPath, True)
+				End If
 				IO.Directory.Move(directoryToPlaceUpdate, tmpPath)
 				IO.Directory.Delete(tmpPath, True)
 			End If
