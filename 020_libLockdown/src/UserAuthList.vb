@@ -99,7 +99,7 @@ Public Class UserAuthList
             Case DBFindEnum.LastAttemptsForUsername
                 db.AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
                 db.AddSelectParameter("Username", Value, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 0)
-                db.AddSelectParameter("UserAuthID", EndDate, SearchParameter.ParamTestEnum.LessThan, SearchParameter.OrderCriteriaEnum.Descending, False, 1)
+                db.AddSelectParameter("AccessStart", EndDate, SearchParameter.ParamTestEnum.LessThan, SearchParameter.OrderCriteriaEnum.Descending, False, 1)
         End Select
         If Top > 0 Then
             db.DBSelectQuery(ClearRecords, _ds, da, Top)
@@ -190,6 +190,7 @@ Public Class UserAuthList
         For Each row In rows
             _table.Rows.Remove(row)
         Next
+        retval = rows.Count > 0
         Return retval
     End Function
 
