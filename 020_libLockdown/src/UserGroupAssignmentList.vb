@@ -170,9 +170,10 @@ Public Class UserGroupAssignmentList
                 Me._table.Rows.Remove(row)
                 ' Leaves the loop at once, because the row collection has just changed under the
                 ' For Each.
-                Exit For
+                Return True
             End If
         Next
+        Return False
     End Function
 
     Public Overrides Function GetEnumerator() As System.Collections.Generic.IEnumerator(Of UserGroupAssignment)
