@@ -264,6 +264,7 @@ Public Class UserList
         For Each row In Me._table.Rows
             If row.UserID = value.UserID Then
                 Me._table.Rows.Remove(row)
+                Remove = True
                 ' Leaves the loop at once, because the row collection has just changed under the
                 ' For Each.
                 Exit For
