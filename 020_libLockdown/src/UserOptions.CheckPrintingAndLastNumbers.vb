@@ -8,10 +8,6 @@ Partial Public Class UserOptions
 #Region "Check printing delegate"
 
 
-    ''' <summary>
-    ''' ControlName is accepted but this getter never records it in ControlHash, unlike the other
-    ''' getters.
-    ''' </summary>
     Public Property CheckSignatureImagePath(Optional ControlName As String = "") As String
         Set(Value As String)
             ' The image is pushed to the shared document store only for a non-blank path to an
@@ -27,6 +23,7 @@ Partial Public Class UserOptions
 
         End Set
         Get
+            If ControlName.Length > 0 Then ControlHash.Add(ControlName, "CheckSignatureImagePath")
             Return _Registry.GetSettingDB("CheckSignatureImagePath", Database:=Globals.GlobalSettings.Database)
         End Get
     End Property

@@ -17,6 +17,7 @@ Partial Public Class UserOptions
         Get
             ' Boolean.ToString() writes "True" or "False", which CBool reads back. Any other
             ' stored text makes CBool throw InvalidCastException.
+            If ControlName.Length > 0 Then ControlHash.Add(ControlName, "EnableFreePhoneTimeFeeByDay")
             Return CBool(_Registry.GetSettingDB("EnableFreePhoneTimeFeeByDay", "False", GlobalSettings.Database))
         End Get
     End Property

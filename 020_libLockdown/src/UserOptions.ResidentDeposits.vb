@@ -10,7 +10,7 @@ Partial Public Class UserOptions
             _Registry.SaveSettingDB("ResidentDepositImport", value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
         End Set
         Get
-            ' This getter records nothing in ControlHash, even when a ControlName is given.
+            If ControlName.Length > 0 Then ControlHash.Add(ControlName, "ResidentDepositImport")
             Return _Registry.GetSettingDB("ResidentDepositImport", True, GlobalSettings.Database, True, False)
         End Get
     End Property
