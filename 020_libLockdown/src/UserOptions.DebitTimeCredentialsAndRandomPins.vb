@@ -159,7 +159,7 @@ Partial Public Class UserOptions
 
     Public Property ReliancePhoneTimeEnabled(Optional ByVal ControlName As String = "") As Boolean
         Get
-            If ControlName.Length > 0 Then ControlHash.Add(ControlName, "RelancePhoneTimeEnabled")
+            If ControlName.Length > 0 Then ControlHash.Add(ControlName, "ReliancePhoneTimeEnabled")
             Return _Registry.GetSettingDB("ReliancePhoneTimeEnabled", False, Globals.GlobalSettings.Database)
         End Get
         Set(ByVal Value As Boolean)

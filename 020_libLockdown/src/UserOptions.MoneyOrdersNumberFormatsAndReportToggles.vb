@@ -173,7 +173,7 @@ Partial Public Class UserOptions
     Public Property PayrollMethod(Optional ControlName As String = "") As Transaction.PayrollType
         Get
             If ControlName.Length > 0 Then
-                ControlHash.Add(ControlName, "PayrolMethod")
+                ControlHash.Add(ControlName, "PayrollMethod")
             End If
             ' The second argument is the number 0, not a named member. Converted to PayrollType,
             ' it becomes whichever member has the value 0. If no member has that value, it becomes
