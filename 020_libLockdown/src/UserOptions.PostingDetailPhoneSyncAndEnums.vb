@@ -16,10 +16,9 @@ Partial Public Class UserOptions
 #Region " Posting Detail File "
     Property PostingDetailExportEnabled(Optional ByVal ControlName As String = "") As Boolean
         Get
-            ' Hashtable.Add throws if this control name is already a key, so this getter must
-            ' be called with a given control name only once; the later getters check Contains
-            ' first and allow repeats.
-            If ControlName.Length > 0 Then ControlHash.Add(ControlName, "PostingDetailExportEnabled")
+            ' The control name is added only when it is not already a key, so this getter may
+            ' be called with the same control name more than once, like the later getters.
+            If ControlName.Length > 0 AndAlso Not ControlHash.Contains(ControlName) Then ControlHash.Add(ControlName, "PostingDetailExportEnabled")
             ' Boolean.ToString writes "True" or "False", which CBool parses on the way back.
             Return CBool(_Registry.GetSettingDB("PostingDetailExportEnabled", "False", GlobalSettings.Database))
         End Get
@@ -29,9 +28,8 @@ Partial Public Class UserOptions
     End Property
     Property PostingExportFormat(Optional ByVal ControlName As String = "") As PendingExport.ExportTypeEnum
         Get
-            ' Same single-call rule as PostingDetailExportEnabled: a repeated control name
-            ' makes Add throw.
-            If ControlName.Length > 0 Then ControlHash.Add(ControlName, "PostingExportFormat")
+            ' As in PostingDetailExportEnabled, a repeated control name is added only once.
+            If ControlName.Length > 0 AndAlso Not ControlHash.Contains(ControlName) Then ControlHash.Add(ControlName, "PostingExportFormat")
             ' The default is the numeric value 7, and the setter stores the number rather than
             ' the member name, so CInt can parse either one.
             Dim sP As String = _Registry.GetSettingDB("PostingExportFormat", 7, GlobalSettings.Database)
@@ -107,8 +105,8 @@ Partial Public Class UserOptions
     End Property
     Property LastDailyPhoneRosterSync(Optional ByVal ControlName As String = "") As Date
         Get
-            ' Same single-call rule: a repeated control name makes Add throw.
-            If ControlName.Length > 0 Then ControlHash.Add(ControlName, "LastDailyPhoneRosterSync")
+            ' A repeated control name is added only once.
+            If ControlName.Length > 0 AndAlso Not ControlHash.Contains(ControlName) Then ControlHash.Add(ControlName, "LastDailyPhoneRosterSync")
             ' With no stored value, this reads as 1/1/1900, a date far in the past, rather
             ' than failing.
             Return _Registry.GetSettingDB("LastDailyPhoneRosterSync", "1/1/1900", GlobalSettings.Database, False, False)
