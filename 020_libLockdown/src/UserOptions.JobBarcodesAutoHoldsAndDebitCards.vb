@@ -302,7 +302,7 @@ Partial Public Class UserOptions
     Property FirstCitizensPreventWeekendExports(Optional ControlName As String = "") As Boolean
         Get
             If ControlName.Length > 0 AndAlso Not ControlHash.Contains(ControlName) Then
-                ControlHash.Add(ControlName, "DebitCardsEnabled")
+                ControlHash.Add(ControlName, "FirstCitizensPreventWeekendExports")
             End If
             Return _Registry.GetSettingDB("FirstCitizensPreventWeekendExports", "FALSE", GlobalSettings.Database)
         End Get
