@@ -551,7 +551,7 @@ Public Class VendingLocationDetailList
         ' The runtime type must match exactly, so a subclass of VendingLocationDetail is refused.
         ' Each call builds a throwaway detail in its own dataset to get that type.
         If value.GetType Is temp.GetType Then
-            _table.AddVendingLocationDetailsRow(value.DataRow)
+            If value.DataRow.Table IsNot _table Then _table.ImportRow(value.DataRow)
         Else
             Throw New ArgumentException("Bad data type")
         End If
@@ -570,10 +570,11 @@ Public Class VendingLocationDetailList
         For Each rw As clDatabase.dsVendingLocationDetails.VendingLocationDetailsRow In Me._table.Rows
             If rw.VendingLocationDetailID = value.VendingLocationDetailID Then
                 Me._table.Rows.Remove(rw)
-                Exit For
+                Return True
             End If
         Next
 
+        Return False
     End Function
 #End Region
 

@@ -281,7 +281,7 @@ Public Class VendingLocationList
     Public Overrides Sub Add(value As VendingLocation)
         ' The type must match VendingLocation exactly, so subclasses are rejected.
         If value.GetType IsNot New VendingLocation().GetType Then Throw New ArgumentException("Bad data type")
-        Me._table.AddVendingLocationsRow(value.DataRow)
+        If value.DataRow.Table IsNot Me._table Then Me._table.ImportRow(value.DataRow)
     End Sub
 
     Public Overrides Sub Remove(value As Object)

@@ -244,7 +244,7 @@ Public Class VendingMachineList
         ' Only the exact VendingMachine type is accepted. A derived type fails the GetType
         ' comparison and throws ArgumentException.
         If value.GetType Is vm.GetType Then
-            _table.AddVendingMachinesRow(value.DataRow)
+            If value.DataRow.Table IsNot _table Then _table.ImportRow(value.DataRow)
         Else
             Throw New ArgumentException("Bad data type")
         End If

@@ -96,7 +96,7 @@ Public Class VendorDetailList
 
     ' Compares the exact type, so objects of a class derived from VendorDetail are refused.
     If value.GetType Is GetType(VendorDetail) Then
-      _table.AddVendorDetailsRow(value.DataRow)
+      If value.DataRow.Table IsNot _table Then _table.ImportRow(value.DataRow)
     Else
       Throw New Exception("Bad data type")
     End If

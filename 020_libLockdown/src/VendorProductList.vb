@@ -185,7 +185,7 @@ Public Class VendorProductList
     Public Overrides Sub Add(ByVal value As VendorProduct)
         ' This is an exact type test, so a subclass of VendorProduct is rejected.
         If value.GetType Is GetType(VendorProduct) Then
-            _table.AddVendorProductsRow(CType(value.DataRow, clDatabase.dsVendorProducts.VendorProductsRow))
+            If value.DataRow.Table IsNot _table Then _table.ImportRow(value.DataRow)
 
         Else
             Throw New Exception("Bad data type")

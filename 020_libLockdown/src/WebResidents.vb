@@ -238,7 +238,7 @@ Public Class WebResidentList
         ' an exact WebResident is accepted.
         Dim t As New WebResident
         If value.GetType Is t.GetType Then
-            _table.AddWebResidentsRow(CType(value.DataRow, clDatabase.dsWebResidents.WebResidentsRow))
+            If value.DataRow.Table IsNot _table Then _table.ImportRow(value.DataRow)
         Else
             Throw New ArgumentException("Bad data type")
         End If
