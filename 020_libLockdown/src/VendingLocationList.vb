@@ -296,9 +296,10 @@ Public Class VendingLocationList
                 ' Rows.Remove takes the row out of the table instead of marking it Deleted. Only
                 ' the first row with a matching id goes.
                 Me._table.Rows.Remove(oRow)
-                Exit For
+                Return True
             End If
         Next
+        Return False
     End Function
 #End Region
 
