@@ -445,7 +445,7 @@ Public Class VendingMachine
 		Dim price As ProductPrice = ProductPrices.Find(ProductPriceList.FindEnum.ByProductID, Product.ProductID)
 
 		'Ensure the machine can sell it
-		If Not (Not Product.WarehouseOutOfStock AndAlso price.IsActiveVend) OrElse price.OutOfStock Then Return VendProductResponseEnum.ProductInactive
+		If IsNothing(price) OrElse Not (Not Product.WarehouseOutOfStock AndAlso price.IsActiveVend) OrElse price.OutOfStock Then Return VendProductResponseEnum.ProductInactive
 
 		'Get the balance of the resident (including BA Credits)
 		If price.VendPrice > Resident.GetPrimaryAccountBalance AndAlso Not price.IsIndigent Then Return VendProductResponseEnum.NSF
@@ -582,11 +582,11 @@ Public Class VendingMachine
 			'check the machine
 			Dim Machine As VendingMachine = Globals.GlobalSettings.VendingMachines.FindByType(VendingMachineList.FindEnum.ByMachineGUID, MachineGUID)
 
-			If IsNothing(Machine) Then Return VendProductResponseEnum.InvalidMachine
+			If IsNothing(Machine) Then Return VendCompleteResponseEnum.Failure
 
 			'Check the product code
 			Dim Product As Product = Globals.GlobalSettings.AllProducts.Find(ProductList.FindEnum.ByOrderCode, ProductCode)
-			If IsNothing(Product) Then Return VendProductResponseEnum.InvalidProductCode
+			If IsNothing(Product) Then Return VendCompleteResponseEnum.Failure
 
 
 			'SECONDARY CHECKS:
