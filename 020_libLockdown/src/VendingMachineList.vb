@@ -258,13 +258,14 @@ Public Class VendingMachineList
         ' Remove is refused while a filter is active.
         If _bFilterActive Then Throw New Exception("Remove attempted with filter active")
         For Each dvm As dsVendingMachines.VendingMachinesRow In _table.Rows
-            ' Rows are matched by VendingMachineID, and Exit For stops after the first match, so
+            ' Rows are matched by VendingMachineID, and Return True stops after the first match, so
             ' at most one row is removed.
             If dvm.VendingMachineID = value.VendingMachineID Then
                 _table.Rows.Remove(dvm)
-                Exit For
+                Return True
             End If
         Next
+        Return False
     End Function
 
 #End Region
