@@ -120,10 +120,11 @@ Public Class VendorDetailList
     For Each rw In _table.Rows
       If rw.DetailID = value.DetailID Then
         _table.Rows.Remove(rw)
-        Exit For
+        Return True
       End If
     Next
 
+    Return False
   End Function
 
   Public Overrides Function GetEnumerator() As System.Collections.Generic.IEnumerator(Of VendorDetail)
