@@ -105,8 +105,10 @@ Public Class VendorProductImport
 					oProduct = _Products.Find(ProductList.FindEnum.ByOrderCode, CInt(parsedLine.SKU))
 				End If
 
-				If oVendorProduct Is Nothing Then
-					oVendorProduct = _VendorProducts.NewVendorProduct
+				If oVendorProduct Is Nothing OrElse oProduct Is Nothing Then
+					If oVendorProduct Is Nothing Then
+						oVendorProduct = _VendorProducts.NewVendorProduct
+					End If
 					If oProduct Is Nothing Then
 						oProduct = _Products.NewProduct
 						If parsedLine.SKU > 9999 Then
@@ -177,18 +179,21 @@ Public Class VendorProductImport
 				End If
 				oInvProduct.DBUpdate()
 				oPriceList.DBFind(ProductPriceList.DBFindEnum.ByProductID, oProduct.ProductID)
-				Dim sitePrice As ProductPrice
+				Dim sitePrice As ProductPrice = Nothing
 				' Stops at the price row that belongs to the onsite customer's price list.
-				For Each sitePrice In oPriceList
-					If sitePrice.PriceListID = GlobalSettings.OnsiteCustomerDetail.PriceListID Then
+				For Each priceRow As ProductPrice In oPriceList
+					If priceRow.PriceListID = GlobalSettings.OnsiteCustomerDetail.PriceListID Then
+						sitePrice = priceRow
 						Exit For
 					End If
 				Next
-				If GlobalSettings.UserOptions.UpdateSitePriceOnVendorProductImport Then
-					sitePrice.SitePrice = oProduct.VendorPrice
+				If sitePrice IsNot Nothing Then
+					If GlobalSettings.UserOptions.UpdateSitePriceOnVendorProductImport Then
+						sitePrice.SitePrice = oProduct.VendorPrice
+					End If
+					sitePrice.TaxRate = GlobalSettings.OnsiteCustomerDetail.TaxRate
+					sitePrice.DBUpdate()
 				End If
-				sitePrice.TaxRate = GlobalSettings.OnsiteCustomerDetail.TaxRate
-				sitePrice.DBUpdate()
 
 				' A product's UPCs are replaced only on the first line that reaches it in this
 				' run. Later lines mapping to the same product leave those UPCs alone.
@@ -327,6 +332,8 @@ Public Class VendorProductImport
 						i -= 1
 					Loop
 				End If
+			Else
+				newImportLine.UnitQty = "1"
 			End If
 			Return newImportLine
 		End If

@@ -512,4 +512,58 @@ Public Class ImportExportTests
         Assert.Equal("SOUTH 1", Assert.Single(Machines).MachineName)
     End Sub
 
+    ''' <summary>
+    ''' A version 1 product file carries no unit quantity: its line for a product the vendor already
+    ''' sells updates the product, at one piece a unit.
+    ''' </summary>
+    <Fact>
+    Public Sub VendorProductImportOfAVersion1FileUpdatesTheProduct()
+        Dim db As clDatabase.Database = Globals.GlobalSettings.Database
+        Dim Entities As New FinancialEntityList
+        Dim Location As FinancialEntity = Entities.NewEntity
+        Location.EntityGroup = FinancialEntity.EntityGroupEnum.Inventory
+        Location.LastName = "STORE ROOM"
+        Location.OpenEntity(db, 0, Transaction.AddTypeEnum.Cash, "")
+        Dim Prices As New PriceList With {.Name = "ONSITE", .MarkupMethod = PriceList.MarkupMethodEnum.Manual, .IsActive = True}
+        Prices.DBNew()
+        Dim Store As FinancialEntity = Entities.NewEntity
+        Store.EntityGroup = FinancialEntity.EntityGroupEnum.CustomerSite
+        Store.LastName = "ONSITE STORE"
+        Store.OpenEntity(db, 0, Transaction.AddTypeEnum.Cash, "")
+        Dim Detail As New CustomerDetail With {.EntityID = Store.EntityID, .PriceListID = Prices.PriceListID}
+        Detail.DBNew()
+        Globals.GlobalSettings.UserOptions.OnsiteCustomerID = Store.EntityID
+        Globals.GlobalSettings.LoadCustomerSites()
+        Dim Vendor As FinancialEntity = Entities.NewEntity
+        Vendor.EntityGroup = FinancialEntity.EntityGroupEnum.Vendor
+        Vendor.LastName = "SOAP SUPPLY"
+        Vendor.OpenEntity(db, 0, Transaction.AddTypeEnum.Cash, "")
+        Globals.GlobalSettings.UserOptions.ImportVendor = CInt(Vendor.EntityID)
+        Dim Soap As New Product With {.ShortDescription = "SOAP", .OrderCode = 73110}
+        Soap.DBNew()
+        Dim Price As New ProductPrice With {.PriceListID = Prices.PriceListID, .ProductID = Soap.ProductID, .ResidentPrice = 150, .IsActive = True}
+        Price.DBNew()
+        Dim Stocked As InventoryProduct = New InventoryProductList().NewInventoryProduct
+        Stocked.ProductID = Soap.ProductID
+        Stocked.InventoryID = CInt(Location.EntityID)
+        Stocked.DBNew()
+        Dim Sold As VendorProduct = New VendorProductList().NewVendorProduct
+        Sold.EntityID = CInt(Vendor.EntityID)
+        Sold.ProductID = Soap.ProductID
+        Sold.SKU = "731101"
+        Sold.IsActive = True
+        Sold.DBNew()
+
+        ' Header: version, site code, price list ID and name, date; then SKU, group, prices, tax,
+        ' description and the active flag.
+        Dim FileName As String = Path.Combine(_Folder, "vendorproducts.txt")
+        File.WriteAllLines(FileName, {"1;" & Globals.GlobalSettings.Site.Code & ";" & Prices.PriceListID & ";ONSITE;01/05/2026", "731101;1;12.00;1.50;0;SOAP BAR;True"})
+        Dim Import As New VendorProductImport With {.Inventory = Location, .FileName = FileName}
+        Import.Import()
+
+        Dim Products As New ProductList
+        Products.DBFind(True, ProductList.DBFindEnum.ByProductID, Soap.ProductID)
+        Assert.Equal("SOAP BAR", Products(0).ShortDescription.Trim)
+    End Sub
+
 End Class
