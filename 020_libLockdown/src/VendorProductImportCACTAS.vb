@@ -64,15 +64,18 @@ Public Class VendorProductImportCACTAS
         ' as a number.
         prodVen1 = _VendorProducts.Find(VendorProductList.FindEnum.ByVendorSKU, pl.SKU, False)
         prod = _Products.Find(ProductList.FindEnum.ByOrderCode, CInt(pl.SKU))
+        If prod Is Nothing Then Throw New ArgumentException("NEW PRODUCT NOT ALLOWED: " & pl.SKU)
         invProduct = _InvProducts.Find(InventoryProductList.FindEnum.ByProductID, prod.ProductID)
         If prodVen1 Is Nothing Then
             prodVen1 = _VendorProducts.NewVendorProduct
             ' Cost per piece in cents, set only when the vendor product is new. For example, 12.00
             ' for 24 pieces gives 1200 / 24 = 50.
             prod.VendorPrice = CInt(CDbl(pl.VendorPrice) * 100 / CDbl(pl.UnitQty))
-            invProduct.Vendor1ID = VendorEntityID
-            invProduct.IsOnsiteItem = True
-            invProduct.IsQtyTracked = True
+            If invProduct IsNot Nothing Then
+                invProduct.Vendor1ID = VendorEntityID
+                invProduct.IsOnsiteItem = True
+                invProduct.IsQtyTracked = True
+            End If
         End If
         ' Products can only be updated here. A SKU with no product already in the list throws
         ' instead of creating one.
@@ -80,7 +83,7 @@ Public Class VendorProductImportCACTAS
             Throw New ArgumentException("NEW PRODUCT NOT ALLOWED: " & pl.SKU)
         Else
             prod.DBUpdate(Nothing)
-            invProduct.DBUpdate(Nothing)
+            If invProduct IsNot Nothing Then invProduct.DBUpdate(Nothing)
         End If
         prodVen1.SKU = pl.SKU
         prodVen1.ProductID = CInt(prod.ProductID)
