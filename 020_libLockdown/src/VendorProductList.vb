@@ -144,7 +144,7 @@ Public Class VendorProductList
         Select Case Type
             Case FindByTwoEnum.ByVendorIDProductID
                 ' Both values are joined into the expression as raw text and must be numeric.
-                rows = CType(_table.Select("EntityID = " & Value1.ToString & "and ProductID = " & Value2.ToString), clDatabase.dsVendorProducts.VendorProductsRow())
+                rows = CType(_table.Select("EntityID = " & Value1.ToString & " and ProductID = " & Value2.ToString), clDatabase.dsVendorProducts.VendorProductsRow())
         End Select
         If rows.GetUpperBound(0) > 0 And AllowMultiple = False Then
             Throw New Exception("Multiple items found with the same identifiers.")
@@ -207,9 +207,10 @@ Public Class VendorProductList
                 ' Rows.Remove takes the row out of the table entirely instead of marking it
                 ' Deleted, so the removal is not among the pending changes.
                 _table.Rows.Remove(productRow)
-                Exit For
+                Return True
             End If
         Next
+        Return False
     End Function
 
     '
