@@ -200,8 +200,8 @@ Public Class VisionAirXML
         ent.Location3 = LineData.Cell
         ' CellNumber is never set from the XML, so Location4 is always empty here.
         ent.Location4 = LineData.CellNumber
-        ent.BookInDate = LineData.BookingDate
-        ent.Birthday = LineData.Birthday
+        If LineData.BookingDate <> #01/01/1800# Then ent.BookInDate = LineData.BookingDate
+        If LineData.Birthday <> #01/01/1800# Then ent.Birthday = LineData.Birthday
         ent.Gender = LineData.Sex
         ent.SocialSecurityID = LineData.SocialSecurity
         ent.DOCNumber = LineData.BookingNumber
@@ -238,6 +238,8 @@ Public Class VisionAirXML
                     LineData.ReleasedDate > Now Then
                 ent.OpenEntity(GlobalSettings.Database(), 0, Transaction.AddTypeEnum.Import, "", GlobalSettings.UserOptions.AdmitKitEnabled, Now, Now, "", 0, 0, GlobalSettings.UserOptions.SecondAdmitKitEnabled)
                 Importing = True
+            Else
+                Exit Sub
             End If
 
         Else

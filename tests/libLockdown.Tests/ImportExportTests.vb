@@ -566,4 +566,30 @@ Public Class ImportExportTests
         Assert.Equal("SOAP BAR", Products(0).ShortDescription.Trim)
     End Sub
 
+    ''' <summary>
+    ''' The jail system's XML export names no booking date: importing a resident already on file
+    ''' keeps the book-in date stored for him.
+    ''' </summary>
+    <Fact>
+    Public Sub VisionAirXMLImportKeepsTheBookInDateOfAResidentOnFile()
+        Dim Resident As FinancialEntity = New FinancialEntityList().NewEntity
+        Resident.EntityGroup = FinancialEntity.EntityGroupEnum.Resident
+        Resident.ResidentIDString = "VA100"
+        Resident.LastName = "AIRD"
+        Resident.OpenEntity(Globals.GlobalSettings.Database, 0, Transaction.AddTypeEnum.Cash, "")
+        Resident.BookInDate = #1/5/2026 8:00:00 AM#
+        Resident.DBUpdate()
+
+        Dim FileName As String = Path.Combine(_Folder, "visionair.xml")
+        File.WriteAllLines(FileName, {"<Inmates><InmateConfinement>", "<JCA_Number>VA100</JCA_Number><Booking_Number>B100</Booking_Number>",
+            "<Name_First>VIC</Name_First><Name_Last>AIRD</Name_Last><Cell_Block>A</Cell_Block><Cell_Number>12</Cell_Number>", "</InmateConfinement></Inmates>"})
+        Dim Import As New VisionAirXML With {.FileName = FileName}
+        Import.Import()
+
+        Dim Residents As New FinancialEntityList
+        Residents.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, "VA100")
+        Assert.Equal("12", Residents(0).Location3.Trim)
+        Assert.Equal(#1/5/2026 8:00:00 AM#, Residents(0).BookInDate)
+    End Sub
+
 End Class
