@@ -344,7 +344,7 @@ Public Class JailTrackerImportV2
         Try
             ' Only this exact pattern in the invariant culture is accepted. Any failure is
             ' swallowed and leaves the default.
-            tempDate = Date.ParseExact(Parts(JailTrackerFormat.Birthday).Trim(""""c), "yyyy-MM-dd hh:mm:ss", System.Globalization.DateTimeFormatInfo.InvariantInfo)
+            tempDate = Date.ParseExact(Parts(JailTrackerFormat.Birthday).Trim(""""c), "yyyy-MM-dd HH:mm:ss", System.Globalization.DateTimeFormatInfo.InvariantInfo)
         Catch ex As Exception
         End Try
 

@@ -139,9 +139,9 @@ Public Class VisionsResidentImport
             .FirstName = LineParts(VisionsResidentFormat.FirstName).Trim
             .MiddleName = LineParts(VisionsResidentFormat.MiddleName).Trim
             Try
-                ' The birthdate must look like "1985-03-07 00:00:00.000". hh is a 12-hour field,
-                ' so hours 13 to 23 fail and fall back to 1/1/1900.
-                .Birthdate = Date.ParseExact(LineParts(VisionsResidentFormat.Birthdate).Trim, "yyyy-MM-dd hh:mm:ss.fff", System.Globalization.CultureInfo.InvariantCulture)
+                ' The birthdate must look like "1985-03-07 00:00:00.000". HH is a 24-hour field,
+                ' so hours 00 to 23 are accepted; other formats fall back to 1/1/1900.
+                .Birthdate = Date.ParseExact(LineParts(VisionsResidentFormat.Birthdate).Trim, "yyyy-MM-dd HH:mm:ss.fff", System.Globalization.CultureInfo.InvariantCulture)
             Catch ex As Exception
                 .Birthdate = #1/1/1900#
             End Try
