@@ -51,7 +51,7 @@ Public Class WITS
         ExportTestLine += ("DUDE" & LineNumber).PadRight(WITSFormat.LASTNAME_LENGTH)
         ExportTestLine += ("BOB" & LineNumber).PadRight(WITSFormat.FIRSTNAME_LENGTH)
         ExportTestLine += LineNumber.ToString.PadRight(WITSFormat.UNIT1_LENGTH)
-        ExportTestLine += LineNumber.ToString.PadRight(WITSFormat.BALANCE_LENGTH).PadLeft(WITSFormat.BALANCE_LENGTH + 16)
+        ExportTestLine += LineNumber.ToString.PadRight(WITSFormat.BALANCE_LENGTH).PadLeft(WITSFormat.BALANCE_START + WITSFormat.BALANCE_LENGTH - WITSFormat.UNIT2_START)
         'sample format:
         ' 100000001DUDE                    BOB       101                         00.00
 
