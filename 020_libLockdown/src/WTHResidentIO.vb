@@ -33,9 +33,9 @@ Public Class WTHResidentIO
     End Structure
 
     ''' <summary>
-    ''' Column indexes. With 14 or more fields, Location4 and the address come from columns 12 to
-    ''' 16. With 19 or more, the ReferenceID is read and the address is rebuilt from columns 18 to
-    ''' 23, replacing the first.
+    ''' Column indexes. With 17 or more fields, Location4 and the address come from columns 12 to
+    ''' 16. With 19 or more, the ReferenceID is read; with 24 or more, the address is rebuilt from
+    ''' columns 18 to 23, replacing the first.
     ''' </summary>
     Enum TFWTHResidentFormat
 
@@ -224,7 +224,7 @@ Public Class WTHResidentIO
             .Location1 = tLine(TFWTHResidentFormat.Location1)
             .Location2 = tLine(TFWTHResidentFormat.Location2)
             .Location3 = tLine(TFWTHResidentFormat.Location3)
-            If tLine.Length > TFWTHResidentFormat.StreetAddr Then      'handle two file formats.  Either 4 fields to construct address line
+            If tLine.Length > TFWTHResidentFormat.ZIPAddr Then      'handle two file formats.  Either 4 fields to construct address line
                 '...or the false 'street' field is blank and it instead is the resident line 4
                 .Location4 = tLine(TFWTHResidentFormat.Location4)
                 .StreetAddr = tLine(TFWTHResidentFormat.StreetAddr)
@@ -233,7 +233,7 @@ Public Class WTHResidentIO
                 .ZIPAddr = tLine(TFWTHResidentFormat.ZIPAddr)
             End If
             If tLine.Length > TFWTHResidentFormat.StreetNum Then .ReferenceID = tLine(TFWTHResidentFormat.ReferenceID)
-            If tLine.Length > TFWTHResidentFormat.StreetNum Then
+            If tLine.Length > TFWTHResidentFormat.Zip Then
                 ' "123", "N" and "Main St" give "123 N Main St"; an empty direction gives "123
                 ' Main St".
                 .StreetAddr = ((tLine(TFWTHResidentFormat.StreetNum) & " " & tLine(TFWTHResidentFormat.StreetDir)).Trim & " " & tLine(TFWTHResidentFormat.Street)).Trim
