@@ -246,9 +246,9 @@ Public Class WVIMISImport
             AreEqual = False
         Else
             If String.Compare(Resident.ResidentIDString, LineData.OffenderId, True) = 0 AndAlso _
-                String.Compare(Resident.FirstName, LineData.Firstname, True) = 0 AndAlso _
-                String.Compare(Resident.LastName, LineData.LastName, True) = 0 AndAlso _
-                String.Compare(Resident.MiddleName, LineData.MiddleName, True) = 0 AndAlso _
+                String.Compare(Resident.FirstName, LineData.Firstname.Trim, True) = 0 AndAlso _
+                String.Compare(Resident.LastName, LineData.LastName.Trim, True) = 0 AndAlso _
+                String.Compare(Resident.MiddleName, LineData.MiddleName.Trim, True) = 0 AndAlso _
                 String.Compare(Resident.SurName, LineData.Suffix, True) = 0 AndAlso _
                 String.Compare(Resident.Location1, LineData.Facility, True) = 0 AndAlso _
                 String.Compare(Resident.Location2, LineData.Building, True) = 0 AndAlso _
@@ -258,7 +258,7 @@ Public Class WVIMISImport
                 Resident.Birthday = LineData.Birthday AndAlso _
                 Resident.EthnicCode = GetEthnicCode(LineData.Race) Then
 
-                If String.Compare(Resident.Gender, CStr(IIf(LineData.Gender = "Female", "F", "M")), True) <> 0 Then
+                If String.Compare(Resident.Gender, CStr(IIf(LineData.Gender.Trim.ToUpper = "FEMALE", "F", "M")), True) <> 0 Then
                     AreEqual = False
                 Else
                     AreEqual = True
