@@ -54,6 +54,9 @@ Public Class WVPropertyItemImport
         oImportLine = ParseImportLine(line)
         ' The OID must match a resident loaded in BeforeImport for the assignment at the end.
         oEntity = _Residents.Find(FinancialEntityList.FindEnum.ByResidentIDString, oImportLine.OID)
+        If oEntity Is Nothing Then
+            Return "Line " & LineNumber & ": no resident found for OID " & oImportLine.OID & vbCrLf
+        End If
         ' Property types are matched against the active groups loaded in BeforeImport. An
         ' unknown type gets a new active group named after it.
         If _PropertyGroups.Find(oImportLine.Property_Type) Is Nothing Then
