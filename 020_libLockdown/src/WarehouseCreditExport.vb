@@ -170,7 +170,7 @@ Public Class BellanexBillImport
 
                 ' Saved after billing so the detail carries the bill's TransactionID.
                 _Detail.DBNew(Nothing)
-                _ImportTotal += BillData.Amount
+                _ImportTotal += BillData.Amount / 100
             End If
 
         End If
@@ -338,7 +338,7 @@ Public Class WesternUnionDepositImport
         For Each RestrictionRule In RestrictionRules
             If RestrictionRule.Location1.Length > 0 Then
                 Dim Facility As Integer = RestrictionHash(RestrictionRule.RestrictionID)
-                If Not FacilityCodes.Contains(Facility) Then
+                If Not FacilityCodes.Contains(RestrictionRule.Location1) Then
                     ' Maps each rule's Location1 code to its facility ID. Rules with a blank
                     ' Location1 are ignored.
                     FacilityCodes.Add(RestrictionRule.Location1, Facility)
@@ -363,6 +363,7 @@ Public Class WesternUnionDepositImport
                             EventLogEntry(Me.GetType(), "Western Union Resident Deposit error: Resident " & ImportLine.InmateID & " was not found.", EventLogType.Error)
                             TotalCount += 1
                         End If
+                        Continue For
                     End If
                     Dim FacilityCode = FacilityCodes(ImportLine.FacilityCode)
 
