@@ -257,9 +257,10 @@ Public Class WebResidentList
         For Each residentRow As clDatabase.dsWebResidents.WebResidentsRow In _table.Rows
             If residentRow.WebResidentID = value.WebResidentID Then
                 _table.Rows.Remove(residentRow)
-                Exit For
+                Return True
             End If
         Next
+        Return False
     End Function
     '
     '   Enumerator support
