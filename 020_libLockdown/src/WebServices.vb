@@ -490,10 +490,10 @@ Public Class WebServices
       ' chunks are discarded.
       If DFResp.Success Then
         ' FileMode.Create overwrites an existing file of the same name.
-        Dim fsz As New IO.FileStream(FileName, IO.FileMode.Create, IO.FileAccess.Write)
-        memstream.WriteTo(fsz)
+        Using fsz As New IO.FileStream(FileName, IO.FileMode.Create, IO.FileAccess.Write)
+          memstream.WriteTo(fsz)
+        End Using
         memstream.Close()
-        fsz.Close()
 
         worked = True
 
@@ -721,6 +721,7 @@ Public Class WebServices
     Dim Out As System.IO.FileStream = Nothing
     Try
       If System.IO.Path.GetExtension(Name).Trim.ToUpper = ".ZIP" Then
+        System.IO.File.WriteAllBytes(Name, Content)
       Else
         Out = System.IO.File.Open(Name, IO.FileMode.Create, IO.FileAccess.Write)
 
