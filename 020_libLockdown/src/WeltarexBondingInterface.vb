@@ -77,6 +77,7 @@ Public Class WeltarexBondingInterface
                         If BondToImport.CauseNumber Is Nothing Then BondToImport.CauseNumber = ""
                         If BondToImport.citationNumber Is Nothing Then BondToImport.citationNumber = ""
                         If BondToImport.WarrantNumber Is Nothing Then BondToImport.WarrantNumber = ""
+                        If BondToImport.comment Is Nothing Then BondToImport.comment = ""
                         If BondToImport.AgencyName.Trim.Length > 0 Then Agency = Agencies.Find(FinancialEntityList.FindEnum.ByName, BondToImport.AgencyName.Trim)
                         BondDetail = BondDetails.FindBond(BondToImport.arrest.Trim, BondToImport.WarrantNumber.Trim, BondToImport.citationNumber.Trim,
                                                           BondToImport.CauseNumber.Trim, BondToImport.Caseno.Trim, BondToImport.comment, Bonds)
@@ -146,6 +147,7 @@ Public Class WeltarexBondingInterface
                                         'we good
                                         Bond.WriteAmount = ((BondToImport.bondamount + BondToImport.Bondfee) * 100)
                                         Bond.DBUpdate()
+                                        BondUpdates += 1
                                     Else
                                         'we're not good
                                         EventLogEntry(Me.GetType, "Cannot modify transaction ID:" & Bond.TransactionID & " because amount paid is greater than the amount of the adjustment.", EventLogType.Error)
@@ -166,6 +168,7 @@ Public Class WeltarexBondingInterface
                                         BondDetail.Courtroom = BondToImport.CourtRoom
                                         BondDetail.BondOffenseDate = BondToImport.offenseDate
                                         BondDetail.DBUpdate()
+                                        BondUpdates += 1
 
                                     Else
                                         'Bond moved agencies
@@ -175,10 +178,10 @@ Public Class WeltarexBondingInterface
                                             ' The old bond is cancelled before the replacement is
                                             ' created under the new agency.
                                             Transaction.CancelBond(Bond, BondDetails.Find(TransactionDetailList.FindEnum.ByTransactionID, Bond.TransactionID), TransactionDetail.BondStatuses.Cancelled, DateNow, DateNow, "")
-                                            ' In this branch the fee path runs only when the first
-                                            ' fee is enabled. If only the second fee is enabled,
+                                            ' In this branch the fee path runs when either fee is
+                                            ' enabled. If neither fee is enabled,
                                             ' the fee arguments are omitted.
-                                            If GlobalSettings.UserOptions.BondFeeEnabled Then
+                                            If GlobalSettings.UserOptions.BondFeeEnabled Or GlobalSettings.UserOptions.SecondBondFeeEnabled Then
                                                 Dim Fee1 As Integer = 0
                                                 Dim Fee2 As Integer = 0
 
@@ -210,13 +213,11 @@ Public Class WeltarexBondingInterface
                                                                    BondToImport.CourtRoom, 0, DateNow, DateNow, "",
                                                                    , , , BondToImport.offenseDate)
                                             End If
-                                            ' Together with the increment after this block, one
-                                            ' moved bond adds two to BondUpdates.
+                                            ' One moved bond adds one to BondUpdates.
                                             BondUpdates += 1
                                         End If
                                     End If
                                 End If
-                                BondUpdates += 1
                                 ' Records the ID of every existing bond that BondCompare flagged,
                                 ' whether or not a change was actually written.
                                 _BondArray.Add(Bond.TransactionID)
