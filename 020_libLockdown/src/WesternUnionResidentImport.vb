@@ -68,9 +68,9 @@ Public Class WesternUnionResidentImport
     Protected Overrides Function ProcessImportLine(ByVal Line As String, ByVal LineNumber As Integer) As String
 
         Dim ParsedLine As ImportLine
-        ' Lines without a comma are skipped. Any other line needs at least eleven fields, as the
+        ' Lines with fewer than eleven fields are skipped, as the
         ' parser reads indexes 0 to 10.
-        If Line.Split(",").Length > 1 Then
+        If Line.Split(",").Length > 10 Then
             ParsedLine = ParseCyrelorResidentLine(Line, LineNumber)
 
             Dim NewWesternUnionResident As WesternUnionResident
