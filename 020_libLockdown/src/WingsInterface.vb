@@ -137,9 +137,9 @@ Public Class WingsInterface
             Resident.Location4 = LineData.Location4.Trim
             Resident.ResidentIDString = LineData.BookingNumber.Trim
 
-            ' DOB is always a Date, so Birthday is set on every update; an unreadable date arrives
-            ' as 1/1/1900.
-            If IsDate(LineData.DOB) Then Resident.Birthday = LineData.DOB
+            ' An unreadable date arrives as 1/1/1900 and leaves an existing resident's Birthday as
+            ' stored.
+            If Resident.IsNew OrElse LineData.DOB <> #1/1/1900# Then Resident.Birthday = LineData.DOB
             ' A rejected SSN is ignored so the rest of the update goes through.
             Try
                 Resident.SocialSecurityID = LineData.SSN
@@ -326,7 +326,7 @@ Public Class WingsInterface
                 String.Compare(Resident.Location2, LineData.Location2.Trim, True) = 0 AndAlso
                 String.Compare(Resident.Location3, LineData.Location3.Trim, True) = 0 AndAlso
                 String.Compare(Resident.Location4, LineData.Location4.Trim, True) = 0 AndAlso
-                (Not IsDate(LineData.DOB) OrElse Resident.Birthday.ToShortDateString = LineData.DOB.ToShortDateString) AndAlso
+                (LineData.DOB = #1/1/1900# OrElse Resident.Birthday.ToShortDateString = LineData.DOB.ToShortDateString) AndAlso
                 String.Compare(Resident.Gender.ToUpper, IIf(LineData.Gender.ToUpper = "F", "F", "M"), True) = 0 AndAlso
                 String.Compare(Resident.ResidentIDString, LineData.BookingNumber.Trim) = 0 AndAlso
                 (LineData.SSN Is Nothing OrElse String.Compare(Resident.SocialSecurityID, LineData.SSN) = 0) AndAlso

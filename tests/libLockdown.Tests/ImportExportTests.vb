@@ -592,4 +592,20 @@ Public Class ImportExportTests
         Assert.Equal(#1/5/2026 8:00:00 AM#, Residents(0).BookInDate)
     End Sub
 
+    <Fact>
+    Public Sub WingsRosterRunAgainWithoutABirthDateKeepsTheBirthday()
+        Dim FileName As String = Path.Combine(_Folder, "wings.csv")
+        File.WriteAllLines(FileName, {"W100,WOOD,WES,,A,1,,,19850314,M,W,BRO,BLK,P1"})
+        Dim First As New WingsInterface With {.FileName = FileName}
+        First.Import()
+        ' The next roster leaves his birth date blank.
+        File.WriteAllLines(FileName, {"W100,WOOD,WES,,A,1,,,,M,W,BRO,BLK,P1"})
+        Dim Again As New WingsInterface With {.FileName = FileName}
+        Again.Import()
+
+        Dim Residents As New FinancialEntityList
+        Residents.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, "W100")
+        Assert.Equal(#3/14/1985#, Residents(0).Birthday)
+    End Sub
+
 End Class
