@@ -203,8 +203,10 @@ Public Class XMLBondExport
 
 
             ' Balances (written minus cleared) are compared, not raw amounts. A write change
-            ' matched by an equal cleared change does not count as a change.
+            ' matched by an equal cleared change does not count as a change, except for a
+            ' percent deposit, where the amount due is a tenth of the written amount.
             If (LastBond.WriteAmount - LastBond.ClrAmount <> Bond.WriteAmount - Bond.ClrAmount) OrElse
+                (B.BondPercentDeposit AndAlso LastBond.WriteAmount <> Bond.WriteAmount) OrElse
                 (LastB.BondFeeAmount - LastB.BondFeeCollected <> B.BondFeeAmount - B.BondFeeCollected) OrElse
                 (LastB.SecondBondFeeAmount - LastB.SecondBondFeeCollected <> B.SecondBondFeeAmount - B.SecondBondFeeCollected) OrElse
                 LastB.CaseNumber <> B.CaseNumber OrElse
