@@ -82,12 +82,10 @@ Public Class ZalberixJuvenileData
         Dim ContactZip As String() 
 
         ' Column 20 is preferred, then 19, then 18.
-        If ImportLine.PossibleContactCityStateZip.Trim().Length > 0 Then
-            If ImportLine.PossibleContactCityStateZip2.Trim().Length > 0 Then 
-                ContactZip = ImportLine.PossibleContactCityStateZip2.Split(" "c)
-            Else 
-                ContactZip = ImportLine.PossibleContactCityStateZip.Split(" "c)
-            End If
+        If ImportLine.PossibleContactCityStateZip2.Trim().Length > 0 Then
+            ContactZip = ImportLine.PossibleContactCityStateZip2.Split(" "c)
+        ElseIf ImportLine.PossibleContactCityStateZip.Trim().Length > 0 Then
+            ContactZip = ImportLine.PossibleContactCityStateZip.Split(" "c)
         Else
             ContactZip = ImportLine.ContactCityStateZip.Split(" "c)
         End If
