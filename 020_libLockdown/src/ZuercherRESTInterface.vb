@@ -182,11 +182,11 @@ Public Class ZuercherRESTInterface
         Next
 
         ' This must run after every record has been processed, because it relies on _FoundInmates
-        ' being complete. Its errors are swallowed.
+        ' being complete. Its errors are logged.
         Try
             Call CloseInactiveInmates()
         Catch ex As Exception
-
+            EventLogEntry(Me.GetType(), ex.Message, EventLogType.Error)
         End Try
 
 
@@ -204,6 +204,8 @@ Public Class ZuercherRESTInterface
         If CurrentNomination IsNot Nothing Then
             If (CurrentNomination.BookingID = Linedata.BookingNumber) AndAlso
                     (CurrentNomination.FirstName = Linedata.FirstName) AndAlso
+                    (CurrentNomination.MiddleName = Linedata.MiddleName) AndAlso
+                    (CurrentNomination.EthnicCode = RaceToEthnicCode(Linedata.Race)) AndAlso
                     (CurrentNomination.LastName = Linedata.LastName) AndAlso
                     ((CurrentNomination.Birthday = Linedata.Birthday) OrElse (Linedata.Birthday = New DateTime(1800, 1, 1))) AndAlso
                     (CurrentNomination.Location1 = Linedata.Annex) AndAlso
@@ -266,21 +268,14 @@ Public Class ZuercherRESTInterface
             CurrentResident.BookInDate = LineData.BookingDate
         End If
 
-        CurrentResident.Birthday = LineData.Birthday
+        If (LineData.Birthday <> New DateTime(1800, 1, 1)) Then
+            CurrentResident.Birthday = LineData.Birthday
+        End If
         CurrentResident.Gender = LineData.Sex
         CurrentResident.DOCNumber = LineData.BookingNumber
         CurrentResident.EntityGroup = FinancialEntity.EntityGroupEnum.Resident
 
-        Select Case LineData.Race.ToUpper
-            Case "W"
-                CurrentResident.EthnicCode = FinancialEntity.EthnicGroupEnum.White
-            Case "B"
-                CurrentResident.EthnicCode = FinancialEntity.EthnicGroupEnum.Black
-            Case "I"
-                CurrentResident.EthnicCode = FinancialEntity.EthnicGroupEnum.Native_American
-            Case Else
-                CurrentResident.EthnicCode = FinancialEntity.EthnicGroupEnum.Unspecified
-        End Select
+        CurrentResident.EthnicCode = RaceToEthnicCode(LineData.Race)
 
         ' New accounts are opened, inactive ones are reopened, and active ones are just updated.
         ' The admit kit settings are passed only on open and reopen.
@@ -298,6 +293,19 @@ Public Class ZuercherRESTInterface
         _FoundInmates.Add(CurrentResident.ResidentIDString)
         _UpdatedInmates += 1
     End Sub
+
+    Private Function RaceToEthnicCode(Race As String) As FinancialEntity.EthnicGroupEnum
+        Select Case Race.ToUpper
+            Case "W"
+                Return FinancialEntity.EthnicGroupEnum.White
+            Case "B"
+                Return FinancialEntity.EthnicGroupEnum.Black
+            Case "I"
+                Return FinancialEntity.EthnicGroupEnum.Native_American
+            Case Else
+                Return FinancialEntity.EthnicGroupEnum.Unspecified
+        End Select
+    End Function
 
     Public Sub CloseInactiveInmates()
         Dim CurrentResident As FinancialEntity
