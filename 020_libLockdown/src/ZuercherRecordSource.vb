@@ -23,7 +23,7 @@ Public Class ZuercherRecordSource
     End Sub
 
     Public Overrides Function FetchRecords() As System.Collections.ArrayList
-        Dim psURLToCall = EndPoint & "?username=" & Username & "&password=" & Password
+        Dim psURLToCall = EndPoint & "?username=" & System.Uri.EscapeDataString(If(Username, String.Empty)) & "&password=" & System.Uri.EscapeDataString(If(Password, String.Empty))
 
         Dim tempList = New ArrayList
 
