@@ -104,6 +104,7 @@ Public Class ZuercherWebXMLBondInterface
 										If BondTransaction.ClrAmount < BondResult.Bond_Amount_Remaining Then
 											BondTransaction.WriteAmount = BondResult.Bond_Amount_Remaining
 											BondTransaction.DBUpdate(Nothing)
+											_BondUpdates += 1
 											If (Globals.GlobalSettings.UserOptions.BondFeeEnabled("") OrElse Globals.GlobalSettings.UserOptions.SecondBondFeeEnabled("")) AndAlso BondResult.Warrant_Number.Trim.Length > 0 Then
 												If Globals.GlobalSettings.UserOptions.BondFeeEnabled("") Then BondDetail.BondFeeAmount = CInt(Globals.GlobalSettings.UserOptions.BondFee("")) Else BondDetail.BondFeeAmount = 0
 												If Globals.GlobalSettings.UserOptions.SecondBondFeeEnabled("") Then BondDetail.SecondBondFeeAmount = CInt(Globals.GlobalSettings.UserOptions.SecondBondFee("")) Else BondDetail.SecondBondFeeAmount = 0
@@ -125,6 +126,7 @@ Public Class ZuercherWebXMLBondInterface
 											BondTransaction.CommentOrig &= " - Sent to new agency."
 											Transaction.CancelBond(BondTransaction, _BondDetails.Find(TransactionDetailList.FindEnum.ByTransactionID, BondTransaction.TransactionID), TransactionDetail.BondStatuses.Cancelled, DateNow, DateNow, "")
 											_BondsCancelled += 1
+											_BondUpdates += 1
 											If (Globals.GlobalSettings.UserOptions.BondFeeEnabled("") OrElse Globals.GlobalSettings.UserOptions.SecondBondFeeEnabled("")) AndAlso BondResult.Warrant_Number.Trim.Length > 0 Then
 												Dim bondFeeAmount As Integer = 0
 												Dim secondBondFeeAmount As Integer = 0
@@ -143,8 +145,8 @@ Public Class ZuercherWebXMLBondInterface
 										BondDetail.BondOffenseDate = BondResult.Offense_Date
 										BondDetail.CaseNumber = BondResult.Docket_Number.Trim
 										BondDetail.DBUpdate(Nothing)
+										_BondUpdates += 1
 									End If
-									_BondUpdates += 1
 								End If
 							End If
 						End If
@@ -160,9 +162,9 @@ Public Class ZuercherWebXMLBondInterface
 			Try
 				For Each Detail As TransactionDetail In _BondDetails
 					' Any unpaid detail loaded above whose tracking number was absent from the
-					' feed is cancelled. An empty or failed feed therefore never reaches here,
-					' because the whole import rolls back first.
-					If _BondIDsInXML IsNot Nothing AndAlso Detail IsNot Nothing AndAlso Not _BondIDsInXML.Contains(Detail.CitationNumber) AndAlso Detail.BondStatus = TransactionDetail.BondStatuses.Unpaid Then
+					' feed is cancelled. A failed feed never reaches here, because the whole
+					' import rolls back first, and a feed with no bonds cancels nothing.
+					If _BondsReceived > 0 AndAlso _BondIDsInXML IsNot Nothing AndAlso Detail IsNot Nothing AndAlso Not _BondIDsInXML.Contains(Detail.CitationNumber) AndAlso Detail.BondStatus = TransactionDetail.BondStatuses.Unpaid Then
 						Dim tran As Transaction = _Bonds.Find(Detail.TransactionID)
 						If Not tran.IsVoided AndAlso tran.UserID = 2 Then
 							Transaction.CancelBond(tran, Detail, TransactionDetail.BondStatuses.Cancelled, Now, Now, Nothing)
@@ -206,19 +208,20 @@ Public Class ZuercherWebXMLBondInterface
 		' -1 means the request never times out.
 		request.Timeout = -1
 
-		Dim response As WebResponse = request.GetResponse()
-		Dim dataStream = response.GetResponseStream()
+		Using response As WebResponse = request.GetResponse()
+			Dim dataStream = response.GetResponseStream()
 
-		Dim Status As HttpWebResponse = CType(response, HttpWebResponse)
-		If Not CInt(Status.StatusCode).ToString.StartsWith("2") Then
-			Throw New Exception("The Zuercher bond web request responded with code " & Status.StatusCode.ToString())
-		End If
+			Dim Status As HttpWebResponse = CType(response, HttpWebResponse)
+			If Not CInt(Status.StatusCode).ToString.StartsWith("2") Then
+				Throw New Exception("The Zuercher bond web request responded with code " & Status.StatusCode.ToString())
+			End If
 
-		Dim xmlDoc As New System.Xml.XmlDocument()
-		xmlDoc.Load(dataStream)
-		' The root element must be "data", and each child element is one bond. If the root is
-		' missing, the resulting exception rolls back the whole import.
-		Return xmlDoc.SelectSingleNode("data").ChildNodes
+			Dim xmlDoc As New System.Xml.XmlDocument()
+			xmlDoc.Load(dataStream)
+			' The root element must be "data", and each child element is one bond. If the root is
+			' missing, the resulting exception rolls back the whole import.
+			Return xmlDoc.SelectSingleNode("data").ChildNodes
+		End Using
 	End Function
 
 	Private Function ConvertXmlToBondFormat(ByVal XmlBond As XmlNode) As ZuercherBond
