@@ -76,7 +76,7 @@ Public Class SDCDebtFile
 					' A positive debt number means the debt was already sent, so only the unpaid
 					' part (WriteAmount - ClrAmount) counts. Otherwise the full written amount
 					' counts. CDbl throws if the debt number is not numeric.
-					If debit.Detail.DebtNumber.Length > 0 AndAlso CDbl(debit.Detail.DebtNumber) > 0 Then
+					If debit.Detail.DebtNumber.Trim.Length > 0 AndAlso CDbl(debit.Detail.DebtNumber) > 0 Then
 						Amount += debtAdjustment.WriteAmount - debtAdjustment.ClrAmount   'Update amount for debt adjustment.
 					Else
 						Amount += debtAdjustment.WriteAmount      'add in full amount for a new debt.
@@ -245,15 +245,16 @@ Public Class SDCDebtFile
 			tdl.DBFind(False, TransactionDetailList.DBFindEnum.ByTransactionID, t.TransactionID)
 			' A transfer with no debt number of its own takes its parent's debt number, which is
 			' saved back to its detail before the resident is included.
-			If Not tdl.Count = 0 AndAlso tdl(0).DebtNumber.Trim.Length > 0 Then
+			td = tdl.Find(TransactionDetailList.FindEnum.ByTransactionID, t.TransactionID)
+			If td IsNot Nothing AndAlso td.DebtNumber.Trim.Length > 0 Then
 				If Not eList.Contains(t.PrimaryEntityID) Then eList.Add(t.PrimaryEntityID)
 			Else
 				Dim newLines As New TransactionDetailList
 				newLines.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, t.ParentTransactionID)
 				If Not newLines.Count = 0 AndAlso newLines(0).DebtNumber.Trim.Length > 0 Then
-					If Not tdl.Count = 0 Then
-						tdl(0).DebtNumber = newLines(0).DebtNumber
-						tdl(0).DBUpdate(Nothing)
+					If td IsNot Nothing Then
+						td.DebtNumber = newLines(0).DebtNumber
+						td.DBUpdate(Nothing)
 						If Not eList.Contains(t.PrimaryEntityID) Then eList.Add(t.PrimaryEntityID)
 					End If
 				End If
@@ -303,7 +304,7 @@ Public Class SDCDebtFile
 						Next
 					End If
 				ElseIf td.DebtNumber = "" Then
-					DebtNumbers.RemoveRow(DebtNumbers.Find(t.TransactionID).DataRow)
+					If Not t.IsVoided Then DebtNumbers.RemoveRow(DebtNumbers.Find(t.TransactionID).DataRow)
 				End If
 			Next
 
@@ -323,15 +324,15 @@ Public Class SDCDebtFile
 			End If
 
 
-			Dim cur_debtnum As String = ""
+			Dim doneDebtNums As New List(Of String)
 			For Each t In PaymentsOnDebts
 				Transfers.DeactivateFilter()
 				Transfers.ActivateFilter("PrimaryEntityID = " & i & " AND TransactionID = " & t.TransactionID, "", DataViewRowState.CurrentRows)
 				td = tdl.Find(TransactionDetailList.FindEnum.ByTransactionID, t.TransactionID)
-				' cur_debtnum only suppresses consecutive repeats, so each run of the same debt
-				' number gives one update. Each update reloads every debt transfer for that debt
-				' number and resident.
-				If Not Transfers.Count = 0 AndAlso Not cur_debtnum = td.DebtNumber Then
+				' Each debt number gives one update per resident. Each update reloads every debt
+				' transfer for that debt number and resident.
+				If Not Transfers.Count = 0 AndAlso Not doneDebtNums.Contains(td.DebtNumber) Then
+					doneDebtNums.Add(td.DebtNumber)
 					NewDebtBills = New TransactionList
 					NewDebtBills.DBFind(True, TransactionList.DBFindEnum.DebtTransfersByDebtNumberAndEntityID, i, td.DebtNumber, 0)
 					Dim Xfer As New ExportTransfer
@@ -341,7 +342,6 @@ Public Class SDCDebtFile
 					Xfer.DebtNumber = CInt(td.DebtNumber)
 					TransferAmounts.Add(Xfer)
 				End If
-				cur_debtnum = td.DebtNumber
 			Next
 
 			' Reset per resident so transfers do not carry over to the next entity.
