@@ -42,7 +42,9 @@ Public Class clCanteenDebtFixImport
                 ' run first.
                 Resident = _Residents.Find(FinancialEntityList.FindEnum.ByResidentIDString, ResID)
 
-                If ErrorMarginAmt < 0 Then
+                If Resident Is Nothing OrElse Facility Is Nothing Then
+                    ' A resident or facility that is not found cannot be corrected and is skipped.
+                ElseIf ErrorMarginAmt < 0 Then
                     'overbilled.
                     _Bills.DBFind(True, TransactionList.DBFindEnum.ActiveBillsByPrimaryAndSecEntities, Resident.EntityID, Facility.EntityID, 0, _OrigDate, MaxDayDate(_OrigDate))
                     ' The credit goes against the first bill in the window that is strictly larger
