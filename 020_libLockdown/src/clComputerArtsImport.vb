@@ -65,7 +65,7 @@ Public Class clComputerArtsImport
                 res = resList.Item(0)
             End If
 
-            res.ResidentIDString = CAImportLine.ResidentID
+            res.ResidentIDString = CAImportLine.ResidentID.Trim
             res.LastName = CAImportLine.LastName
             res.FirstName = CAImportLine.FirstName
             res.MiddleName = CAImportLine.MiddleName
