@@ -121,16 +121,18 @@ Public Class clDebitCardHashListFromFile
                         ImportLine = DirectCast(SingleLine, clACHImport_TransysaRapid.ImportLine)
 
                         HashOnly2 = ImportLine.CardHash
-                        _HashInList &= ", "
-                        CurrentChar2 = 0
-                        For Each Character In HashOnly2
-                            If CurrentChar2 > 0 Then
-                                _HashInList &= " + "
-                            End If
-                            _HashInList &= "CHAR(" & Asc(Character).ToString & ")"
-                            CurrentChar2 += 1
-                        Next Character
-                        _HashInList &= " "
+                        If HashOnly2.Length > 0 Then
+                            _HashInList &= ", "
+                            CurrentChar2 = 0
+                            For Each Character In HashOnly2
+                                If CurrentChar2 > 0 Then
+                                    _HashInList &= " + "
+                                End If
+                                _HashInList &= "CHAR(" & Asc(Character).ToString & ")"
+                                CurrentChar2 += 1
+                            Next Character
+                            _HashInList &= " "
+                        End If
                     End If
             End Select
         End If
