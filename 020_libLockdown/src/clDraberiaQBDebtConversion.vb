@@ -86,10 +86,11 @@ Public Class clDraberiaQBDebtConversion
                 temp_array = strImportItem.Split(New Char() {CChar(":")})
                 strImportItem = temp_array(0)
             End If
+            strImportItem = strImportItem.Trim(CChar(""""))
             If strImportItem = "BEARD TRIM" Or strImportItem = "BT" Then
                 strImportItem = "HAIRCUT"
             End If
-            Temp.Item = strImportItem.Trim(CChar(""""))
+            Temp.Item = strImportItem
 
             If IsNumeric(split(SelvinixDebtFormat.Amount)) Then
                 ' Dollars are converted to cents. "12.50" becomes 1250, and half-cent values are
