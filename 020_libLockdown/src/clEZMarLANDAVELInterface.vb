@@ -108,8 +108,10 @@ Public Class clEZMarLANDAVELInterface
             ' Privilege level is only applied when opening or reopening, so an already active
             ' resident keeps the current level.
             If .IsNew Then
-                .PrivilegeLevel = TAGLine.PrivilegeLevel
-                .OpenEntity(GlobalSettings.Database, UDIC, Transaction.AddTypeEnum.Import, "IMPORTED", GlobalSettings.UserOptions.AdmitKitEnabled, Now, Now, , , , GlobalSettings.UserOptions.SecondAdmitKitEnabled)
+                If TAGLine.IsActive Then
+                    .PrivilegeLevel = TAGLine.PrivilegeLevel
+                    .OpenEntity(GlobalSettings.Database, UDIC, Transaction.AddTypeEnum.Import, "IMPORTED", GlobalSettings.UserOptions.AdmitKitEnabled, Now, Now, , , , GlobalSettings.UserOptions.SecondAdmitKitEnabled)
+                End If
             ElseIf Not .IsActive And TAGLine.IsActive Then
                 .PrivilegeLevel = TAGLine.PrivilegeLevel
                 .ReopenEntity(GlobalSettings.UserOptions.AdmitKitEnabled, GlobalSettings.UserOptions.SecondAdmitKitEnabled)
