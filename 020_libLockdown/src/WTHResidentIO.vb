@@ -117,11 +117,10 @@ Public Class WTHResidentIO
         End If
 
         If rLine.Race.Trim.Length > 0 Then
-            ' Race is compared untrimmed, so only exactly W or B map; anything else is
-            ' Unspecified.
-            If rLine.Race = "W" Then
+            ' Race is compared trimmed: W or B map; anything else is Unspecified.
+            If rLine.Race.Trim = "W" Then
                 tFE.EthnicCode = FinancialEntity.EthnicGroupEnum.White
-            ElseIf rLine.Race = "B" Then
+            ElseIf rLine.Race.Trim = "B" Then
                 tFE.EthnicCode = FinancialEntity.EthnicGroupEnum.Black
             Else
                 tFE.EthnicCode = FinancialEntity.EthnicGroupEnum.Unspecified

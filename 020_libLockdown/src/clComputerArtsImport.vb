@@ -129,7 +129,7 @@ Public Class clComputerArtsImport
         '...Parse Booking booking info: date, booking number
         ImportLine.BookingNumber = ca(6)
 
-        ImportLine.Race = ca(10)
+        ImportLine.Race = ca(10).Trim
         ImportLine.Gender = ca(9)
 
         Dim bookingDate As System.DateTime

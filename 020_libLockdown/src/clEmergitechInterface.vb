@@ -101,6 +101,7 @@ Public Class clEmergitechInterface
 
         ' W, B and H map in either case. Any other code, or a blank, becomes Unspecified.
         If iLine.Race.Trim.Length > 0 Then
+            iLine.Race = iLine.Race.Trim
             If iLine.Race = "w" Or iLine.Race = "W" Then
                 rec.EthnicCode = FinancialEntity.EthnicGroupEnum.White
             ElseIf iLine.Race = "B" Or iLine.Race = "b" Then
