@@ -54,8 +54,8 @@ Public Class clEvviriaPhonePINImport
         Dim Command_OdbcCommand As New OdbcCommand("SELECT * FROM [TID Report_rpt$]", Connection_OdbcConnection)
         Dim da_Oeams As New OdbcDataAdapter(Command_OdbcCommand)
         Dim ds_data As New DataSet
-        ' If opening or reading the sheet fails, the error is swallowed and the flag below stays
-        ' False. No rows are processed and an empty warning string is returned.
+        ' If opening or reading the sheet fails, the connection is closed and the error is
+        ' passed on to the caller.
         Try
             Connection_OdbcConnection.Open()
 
@@ -71,6 +71,8 @@ Public Class clEvviriaPhonePINImport
             Catch ex2 As Exception
 
             End Try
+            da_Oeams.Dispose()
+            Throw
         End Try
         If bln_FileIsOpen Then
             Try
@@ -105,6 +107,8 @@ Public Class clEvviriaPhonePINImport
                 DB.CommitTransaction()
             Catch ex As Exception
                 DB.RollbackTransaction()
+                da_Oeams.Dispose()
+                Connection_OdbcConnection.Close()
                 Throw ex.GetBaseException
             End Try
 
@@ -114,7 +118,7 @@ Public Class clEvviriaPhonePINImport
         Connection_OdbcConnection.Close()
 
 
-        ' This runs even when the file could not be opened.
+        ' This runs after the file has been read.
         AfterImport()
 
         Return _Warnings
