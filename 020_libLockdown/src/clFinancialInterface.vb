@@ -182,6 +182,7 @@ Public Class FinancialInterfaceDetailList
 
             If row.FinancialInterfaceDetailID = value.FinancialInterfaceDetailID Then
                 _table.Rows.Remove(row)
+                Remove = True
             End If
 
         Next
@@ -577,6 +578,7 @@ Public Class FinancialInterfaceList
 
             If row.TransactionID = value.TransactionID Then
                 _table.Rows.Remove(row)
+                Remove = True
             End If
 
         Next
