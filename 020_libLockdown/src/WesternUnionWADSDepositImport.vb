@@ -217,7 +217,7 @@ Public Class WesternUnionWADSDepositImport
                 Dim ExportDir = New System.IO.DirectoryInfo(IO.Path.Combine(GlobalSettings.UserOptions.WesternUnionResidentIOPath(""), "WADSFailures"))
                 If Not ExportDir.Exists Then ExportDir.Create()
 
-                FailureExport.FileName = ExportDir.FullName & "\WADSFailedDepositExport" & DateNow.ToString("MMddyyyyhhmmss") & ".csv"
+                FailureExport.FileName = ExportDir.FullName & "\WADSFailedDepositExport" & DateNow.ToString("MMddyyyyHHmmss") & ".csv"
                 FailureExport.FileContents = _FailedLines.ToString
 
                 FailureExport.ExportFile(Nothing)

@@ -63,6 +63,7 @@ Public Class clIXVELIOPropertyPurchaseImport
 			Loop
 		Catch ex As Exception
 			EventLogEntry(Me.GetType, ex.Message, EventLogType.Error)
+			Throw
 		End Try
 
 	End Function
@@ -87,7 +88,7 @@ Public Class clIXVELIOPropertyPurchaseImport
 			If Not System.IO.Directory.Exists(System.IO.Path.Combine(GlobalSettings.UserOptions.IXVELIOPropertyImportFolder, "FailureLogs")) Then
 				System.IO.Directory.CreateDirectory(System.IO.Path.Combine(GlobalSettings.UserOptions.IXVELIOPropertyImportFolder, "FailureLogs"))
 			End If
-			_FileName = System.IO.Path.Combine(System.IO.Path.Combine(GlobalSettings.UserOptions.IXVELIOPropertyImportFolder, "FailureLogs"), "ErrorLog-" & DateTime.Now.ToString("MMddyyyyhhmmss") & ".txt")
+			_FileName = System.IO.Path.Combine(System.IO.Path.Combine(GlobalSettings.UserOptions.IXVELIOPropertyImportFolder, "FailureLogs"), "ErrorLog-" & DateTime.Now.ToString("MMddyyyyHHmmss") & ".txt")
 
 			ExportFile()
 
@@ -174,8 +175,8 @@ Public Class clIXVELIOPropertyPurchaseImport
 		Preorder = Preorders.Find(Resident.EntityID, Product.ProductID)
 
 		' Site assignment and price checks run only for new preorders.
-		If Preorder Is Nothing Then
-			Preorder = Preorders.NewPreorder()
+		If Preorder Is Nothing OrElse Preorder.IsNew Then
+			If Preorder Is Nothing Then Preorder = Preorders.NewPreorder()
 			Preorder.OrderEntityID = Resident.EntityID
 			Preorder.SaleEntityID = GlobalSettings.UserOptions.DefaultSaleEntityID
 			Preorder.ProductID = Product.ProductID
