@@ -30,11 +30,11 @@ Public Class clImportReconcile
             ' the key.
             _ImportHash.Add(LineArray(0), LineArray(2))
         ElseIf LineArray(1) <> "" Then
-            _ImportHash.Add(LineArray(1), LineArray(2))
+            _ImportHash(LineArray(1)) = LineArray(2)
             If _ImportHash(LineArray(1) & LineArray(2)) Is Nothing Then
                 _ImportHash.Add(LineArray(1) & LineArray(2), 1)
             Else
-                _ImportHash.Add(LineArray(1) & LineArray(2), _ImportHash(LineArray(1) & LineArray(2)) + 1)
+                _ImportHash(LineArray(1) & LineArray(2)) = _ImportHash(LineArray(1) & LineArray(2)) + 1
             End If
         End If
 
