@@ -725,10 +725,14 @@ Public Class InventoryProductList
     End Property
 
     Public Overrides Sub Add(ByVal value As InventoryProduct)
-        Dim prod As Product
 
-        If value.GetType Is prod.GetType Then
-            _table.AddInventoryProductsRow(value.DataRow)
+        If TypeOf value Is InventoryProduct Then
+            ' A row of another table is copied in; a row of this list's table is already in it.
+            If value.DataRow.RowState = DataRowState.Detached Then
+                _table.AddInventoryProductsRow(value.DataRow)
+            ElseIf value.DataRow.Table IsNot _table Then
+                _table.ImportRow(value.DataRow)
+            End If
         Else
             Throw New Exception("Bad data type")
         End If
@@ -749,7 +753,7 @@ Public Class InventoryProductList
             For Each row In _table.Rows
                 If row.InventoryProductID = value.InventoryProductID Then
                     _table.Rows.Remove(row)
-                    Exit For
+                    Return True
                 End If
             Next
         End If
