@@ -289,7 +289,8 @@ Public Class clJailManagement2k
             Me._FoundResidentArray.Add(_FEntity.ResidentIDString)
         Catch ex As Exception
             ' Rethrowing stops the whole import, which also skips the release pass.
-            Throw New Exception("Error on: " & _FEntity.ResidentIDString & " is a new inmate?" & _FEntity.IsNew.ToString())
+            If _FEntity Is Nothing Then Throw New Exception("Error on: " & LineData.SID & " before resident lookup", ex)
+            Throw New Exception("Error on: " & _FEntity.ResidentIDString & " is a new inmate?" & _FEntity.IsNew.ToString(), ex)
         End Try
     End Sub
     Private Function ReadDBLine(ByVal Reader As Odbc.OdbcDataReader) As ReaderLine
