@@ -36,6 +36,7 @@ Public Class clPatch
         _ftp.Login("FTP_USER", "FTP_PASSWORD")
         _ftp.ChangeCurrentFolder("/updates/lockdown/")
         _ftp.ReceiveFile("version.xml", _path & "\version.xml")
+        _ftp.Disconnect()
 
         AddHandler _ftp.FileTransferStatus, AddressOf FtpEventHandle
 
@@ -110,6 +111,7 @@ Public Class clPatch
             _AsyncFtp.Login("FTP_USER", "FTP_PASSWORD")
             _AsyncFtp.ChangeCurrentFolder("/updates/lockdown/")
             _AsyncFtp.ReceiveFile(fileName, _path & "\" & fileName)
+            _AsyncFtp.Disconnect()
             RaiseEvent ZipEvent(Me, zip.Decompressing)
 
             'Decompress the zip file

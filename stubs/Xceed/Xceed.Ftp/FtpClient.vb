@@ -72,6 +72,11 @@ Public Class FtpClient
             End Sub)
     End Sub
 
+    ''' <summary>Ends the session: a later request needs a new Connect.</summary>
+    Public Sub Disconnect()
+        _host = Nothing
+    End Sub
+
     Private Function CreateRequest(ByVal fileName As String, ByVal method As String) As FtpWebRequest
         If _host Is Nothing Then Throw New FtpException("Connect was not called.")
         ' A path from the root is written with %2F, so the server does not start in the login folder.
