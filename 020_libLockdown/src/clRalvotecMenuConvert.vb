@@ -30,7 +30,7 @@ Public Class clRalvotecMenuConvert
 
         strAry = line.Split(";"c)
         ' Shorter lines return a default ImportLine with OrderCode 0 and IsActive False.
-        If strAry.Length >= 4 Then
+        If strAry.Length >= 5 Then
             ' The first column is negated, so a true value such as "True" or "1" marks the product
             ' inactive.
             RetVal.IsActive = Not CBool(strAry(RalvotecProductFormat.IsActive))
