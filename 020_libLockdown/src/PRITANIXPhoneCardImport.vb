@@ -161,14 +161,15 @@ Public Class PRITANIXPhoneCardImport
         _BATCH = DBToString(row(3))
         _Value = DBToString(row(2))
 
-        ' For example, "$5.00" becomes "500". A blank value stays empty, so CLng below fails
-        ' for a row that has a card number.
+        ' For example, "$5.00" becomes "500". A blank value becomes "0".
         If _Value.Trim.Length > 0 Then
             _Value = _Value.Replace("$", "")
 
             _Value = CDec(_Value)
             _Value *= 100
             _Value = CInt(_Value)
+        Else
+            _Value = "0"
         End If
 
         If Not PropGroup Is Nothing AndAlso _CARDNO.Trim.Length > 0 Then

@@ -68,8 +68,8 @@ Public Class clResidentPropertyImport
 		Dim DataCommand As New System.Data.Odbc.OdbcCommand("SELECT * FROM [Sheet1$]", conn)
 		Dim dataAdapter As New System.Data.Odbc.OdbcDataAdapter(DataCommand)
 		Dim dataSet As New DataSet
-		' A failed open or read leaves transactionOpen False. No rows are processed, but
-		' AfterImport still runs.
+		' A failed open or read closes the connection and rethrows, so no rows are processed and
+		' AfterImport does not run.
 		Try
 			conn.Open()
 			dataAdapter.Fill(dataSet, "Sheet1")
@@ -80,6 +80,7 @@ Public Class clResidentPropertyImport
 			Catch exc As Exception
 
 			End Try
+			Throw
 
 		End Try
 
@@ -99,6 +100,8 @@ Public Class clResidentPropertyImport
 				db.CommitTransaction()
 			Catch ex As Exception
 				db.RollbackTransaction()
+				dataAdapter.Dispose()
+				conn.Close()
 				Throw ex.GetBaseException
 			End Try
 		End If
@@ -130,6 +133,8 @@ Public Class clResidentPropertyImport
 			_Value = CDec(_Value)
 			_Value *= 100
 			_Value = CInt(_Value)
+		Else
+			_Value = "0"
 		End If
 
 		If PropertyGroup IsNot Nothing Then
