@@ -101,6 +101,7 @@ Public Class clSouthernCashlessResidents
                 _Database.CommitTransaction()
             Catch ex As Exception
                 _Database.RollbackTransaction()
+                b.Close()
 
                 Throw ex.GetBaseException
             End Try
@@ -179,7 +180,7 @@ Public Class clSouthernCashlessResidents
                     _FinancialEntity.BillInternal(Nothing, DebtFund, CLng(DebtAmount * 100), "Negative Balance on Import", Transaction.BillTypeEnum.SalesFees, 0, 0, DateNow, DateNow, "", 0, 0, 0, False, 0, False, False, Nothing, 0)
                 End If
                 'overdraft from debt
-                If DebtFund IsNot Nothing AndAlso CDbl(_Debt) < 0 Then
+                If DebtFund IsNot Nothing AndAlso _Debt.Trim.Length > 0 AndAlso CDbl(_Debt) < 0 Then
                     _FinancialEntity.BillInternal(Nothing, DebtFund, CLng(-1 * CDbl(_Debt) * 100), "Debt Balance on Import", Transaction.BillTypeEnum.SalesFees, 0, 0, DateNow, DateNow, "", 0, 0, 0, False, 0, False, False, Nothing, 0)
                 End If
             Else
@@ -202,7 +203,7 @@ Public Class clSouthernCashlessResidents
         End If
         ' Only the text TRUE, in any case and trimmed, closes the account. This runs after the
         ' balance work, within the same transaction.
-        If _IsReleased.ToUpper.Trim = "TRUE" Then
+        If _FinancialEntity IsNot Nothing AndAlso _IsReleased.ToUpper.Trim = "TRUE" Then
             _FinancialEntity.CloseEntity(Nothing)
         End If
 
