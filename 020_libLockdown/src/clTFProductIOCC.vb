@@ -160,6 +160,7 @@ Public Class clTFProductIOCC
                 db.RollbackTransaction()
                 Throw ex.GetBaseException
             Finally
+                objDBConnection.Close()
             End Try
         End If
         objDBConnection.Close()
