@@ -16,13 +16,14 @@ Public Class clTempImport
         Dim G As Globals = Globals.GlobalSettings
         Dim db As Database = GlobalSettings.Database
         Dim iLine As ImportLine = ParseImportLine(Line, LineNumber)
+        If iLine.ID Is Nothing Then Return Nothing
 
         Dim resList As New FinancialEntityList
         resList.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, iLine.ID.Trim)
 
         ' Residents already on file by ID are left unchanged.
         If resList.Count < 1 Then
-            If iLine.ID <> 999 Then
+            If iLine.ID <> "999" Then
                 Dim Person As FinancialEntity = resList.NewEntity
                 Person.ResidentIDString = iLine.ID
                 Person.LastName = iLine.LastName
@@ -54,7 +55,7 @@ Public Class clTempImport
 
         s = Line.Split(",")
 
-        If s.Length > 1 Then
+        If s.Length > 8 Then
             r.ID = s(1).Trim
             r.LastName = s(2)
 
@@ -69,8 +70,8 @@ Public Class clTempImport
                 r.FirstName = s(3)
                 r.MiddleName = ""
             End If
-            r.balance = s(5)
-            r.savings = s(8)
+            r.balance = If(s(5).Trim = "", 0, CDbl(s(5)))
+            r.savings = If(s(8).Trim = "", 0, CDbl(s(8)))
         End If
 
         Return r
