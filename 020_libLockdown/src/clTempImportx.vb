@@ -30,10 +30,11 @@ Public Class clTempImportx
         Dim entities As New FinancialEntityList()
         Dim e As FinancialEntity
         line2parse = ParseImportLine(Line, LineNumber)
+        If line2parse.ID Is Nothing Then Return Nothing
 
         entities.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, line2parse.ID.Trim())
         If entities.Count < 1 Then
-            If line2parse.ID <> 999 Then
+            If line2parse.ID <> "999" Then
                 e = entities.NewEntity()
                 e.ResidentIDString = line2parse.ID
                 e.LastName = line2parse.LastName
@@ -59,13 +60,13 @@ Public Class clTempImportx
     End Function
     ''' <summary>
     ''' Uses comma fields 1 (ID), 2 (last name), 3 (names), 5 (balance) and 8 (savings), and ignores
-    ''' field 0. A line with no comma returns an empty ImportLine whose ID is Nothing.
+    ''' field 0. A line with fewer than nine fields returns an empty ImportLine whose ID is Nothing.
     ''' </summary>
     Private Function ParseImportLine(ByVal Line As String, ByVal LineNumber As Integer) As ImportLine
         Dim parse() As String
         Dim im As New ImportLine
         parse = Line.Split(",")
-        If parse.Length > 1 Then
+        If parse.Length > 8 Then
             im.ID = parse(1).Trim()
             im.LastName = parse(2)
             Dim seperated() As String = parse(3).Split(CChar(" "))
@@ -79,8 +80,8 @@ Public Class clTempImportx
                 im.MiddleName = ""
 
             End If
-            im.balance = parse(5)
-            im.savings = parse(8)
+            im.balance = If(parse(5).Trim = "", 0, CDbl(parse(5)))
+            im.savings = If(parse(8).Trim = "", 0, CDbl(parse(8)))
 
         End If
 
