@@ -28,6 +28,10 @@ Public Class clTempNorvario
 
         ThisImportLine = ParseImportLine(Line, LineNumber)
 
+        If ThisImportLine.ID Is Nothing Then
+            Return Nothing
+        End If
+
         Entities.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, ThisImportLine.ID)
 
         If Entities.Count < 1 Then
@@ -72,10 +76,9 @@ Public Class clTempNorvario
         Dim ReturnVal As ImportLine
         Dim ThisLineArray() As String
 
-        ' A line needs at least six fields once it has more than one, otherwise reading fields 2
-        ' to 5 throws. A line with one field returns an empty ImportLine.
+        ' A line with fewer than six fields returns an empty ImportLine.
         ThisLineArray = Line.Split(";"c)
-        If ThisLineArray.Length > 1 Then
+        If ThisLineArray.Length > 5 Then
             Dim strID As String
             strID = ThisLineArray(0)
             ' The ID must contain a "-", a "J" and an "R"; the first of each is removed. A missing
