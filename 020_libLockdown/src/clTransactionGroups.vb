@@ -558,10 +558,14 @@ Public Class TransactionGroupList
     End Property
 
     Public Overrides Sub Add(ByVal value As TransactionGroup)
-        ' Only an exact TransactionGroup passes, and subclasses are rejected. ADO.NET also refuses
-        ' a row that already belongs to another table.
+        ' Only an exact TransactionGroup passes, and subclasses are rejected. A row of another
+        ' table is copied in; a row of this list's table is already in it.
         If value.GetType Is GetType(libLockdown.TransactionGroup) Then
-            _table.AddTransactionGroupsRow(CType(value.DataRow, clDatabase.dsTransactionGroups.TransactionGroupsRow))
+            If value.DataRow.RowState = DataRowState.Detached Then
+                _table.AddTransactionGroupsRow(CType(value.DataRow, clDatabase.dsTransactionGroups.TransactionGroupsRow))
+            ElseIf value.DataRow.Table IsNot _table Then
+                _table.ImportRow(value.DataRow)
+            End If
         Else
             Throw New Exception("Bad data type")
         End If
@@ -582,7 +586,7 @@ Public Class TransactionGroupList
             For Each row As clDatabase.dsTransactionGroups.TransactionGroupsRow In _table.Rows
                 If row.TransactionGroupID = value.TransactionGroupID Then
                     _table.Rows.Remove(row)
-                    Exit For
+                    Return True
                 End If
             Next
         End If
