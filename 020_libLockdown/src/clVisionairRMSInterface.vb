@@ -150,6 +150,9 @@ Public Class clVisionairRMSInterface
         Try
             ' The snapshot is taken before any row is imported, so comparisons and the later
             ' release pass see the state at the start of the run.
+            _FoundResidentArray.Clear()
+            _RecordsUpdated = 0
+            Errors = ""
             LoadLockdownResidents()
             Connection.Open()
 
@@ -160,6 +163,7 @@ Public Class clVisionairRMSInterface
             Else
                 Do While Reader.Read
                     Try
+                        LineData = New ReaderLine
                         LineData = ReadDBLine(Reader)
                         If Not ResidentsAreEqual(LineData) Then
                             ' Rows whose derived ID contains "Suggest" (case-sensitive) are
@@ -171,15 +175,16 @@ Public Class clVisionairRMSInterface
                         End If
                     Catch ex As Exception
                         Errors &= ex.Message & vbCrLf
+                        If LineData.JCA IsNot Nothing Then _FoundResidentArray.Add(LineData.JCA)
                         Continue Do
                     End Try
                 Loop
             End If
             If _RecordsUpdated Then
                 EventLogEntry(Me.GetType, "VisionAir RMS Interface updated " & _RecordsUpdated & " records.", EventLogType.Information)
-                If Errors.Trim.Length > 0 Then
-                    EventLogEntry(Me.GetType, "VisionAir RMS Interface encountered these errors: " & Errors, EventLogType.Error)
-                End If
+            End If
+            If Errors.Trim.Length > 0 Then
+                EventLogEntry(Me.GetType, "VisionAir RMS Interface encountered these errors: " & Errors, EventLogType.Error)
             End If
 
         Finally
