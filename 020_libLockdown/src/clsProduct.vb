@@ -278,7 +278,12 @@ Public Class ProductPriceList
         ' The exact-type test rejects classes derived from ProductPrice.
         If value.GetType Is GetType(ProductPrice) Then
             Dim ua As ProductPrice = value
-            _table.AddProductPricingRow(ua.DataRow)
+            ' A row of another table is copied in; a row of this list's table is already in it.
+            If ua.DataRow.RowState = DataRowState.Detached Then
+                _table.AddProductPricingRow(ua.DataRow)
+            ElseIf ua.DataRow.Table IsNot _table Then
+                _table.ImportRow(ua.DataRow)
+            End If
         Else
             Throw New Exception("Bad data type")
         End If
@@ -303,9 +308,10 @@ Public Class ProductPriceList
                 _table.Rows.Remove(r)
                 ' The loop must end right away, because the row collection has just been
                 ' changed under the For Each enumerator.
-                Exit For
+                Return True
             End If
         Next
+        Return False
     End Function
 
     ''' <summary>
@@ -642,7 +648,12 @@ Public Class ProductUPCList
         Dim ua As ProductUPC
         If value.GetType Is GetType(ProductUPC) Then
             ua = DirectCast(value, ProductUPC)
-            _table.AddProductUPCsRow(ua.DataRow)
+            ' A row of another table is copied in; a row of this list's table is already in it.
+            If ua.DataRow.RowState = DataRowState.Detached Then
+                _table.AddProductUPCsRow(ua.DataRow)
+            ElseIf ua.DataRow.Table IsNot _table Then
+                _table.ImportRow(ua.DataRow)
+            End If
         Else
             Throw New Exception("Bad data type")
         End If
@@ -659,9 +670,10 @@ Public Class ProductUPCList
                 ' Only the first row with the same UPC text is taken out of the table. It is
                 ' not marked Deleted.
                 _table.Rows.Remove(r)
-                Exit For
+                Return True
             End If
         Next
+        Return False
     End Function
 
     Public Overrides Function GetEnumerator() As System.Collections.Generic.IEnumerator(Of ProductUPC)
