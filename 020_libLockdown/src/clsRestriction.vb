@@ -257,7 +257,14 @@ Public Class RestrictionFundList
     Public Overrides Sub Add(ByVal value As RestrictionFund)
         ' The type must be exactly RestrictionFund; derived types are rejected.
         If value.GetType Is GetType(RestrictionFund) Then
-            _table.AddRestrictionFundsRow(CType(value.DataRow, dsRestrictionFunds.RestrictionFundsRow))
+            Dim addRow As dsRestrictionFunds.RestrictionFundsRow = CType(value.DataRow, dsRestrictionFunds.RestrictionFundsRow)
+            ' A row not yet in any table is added; a row from another table is copied in; a row
+            ' already in this list's table is left as it is.
+            If addRow.RowState = DataRowState.Detached Then
+                _table.AddRestrictionFundsRow(addRow)
+            ElseIf addRow.Table IsNot _table Then
+                _table.ImportRow(addRow)
+            End If
         Else
             Throw New Exception("Bad data type")
         End If
