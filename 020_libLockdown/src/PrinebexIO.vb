@@ -49,6 +49,7 @@ Public Class PrinebexIO
     ''' collections live on this instance, so entries from earlier export calls remain.
     ''' </summary>
     Private _ExportList As New ArrayList
+    Private _ExportInvoices As New Hashtable
     ''' <summary>
     ''' Residents who were active before BeforeImport marked every resident inactive.
     ''' </summary>
@@ -272,6 +273,7 @@ Public Class PrinebexIO
                         If Not _ExportHash.Contains(CStr(exportobject.EntityID) & "|" & Invoice.Reference) Then
                             _ExportHash.Add(CStr(exportobject.EntityID) & "|" & Invoice.Reference, exportobject)
                             _ExportList.Add(exportobject)
+                            _ExportInvoices.Add(exportobject, Invoice)
                         End If
 
                     Next
@@ -282,9 +284,7 @@ Public Class PrinebexIO
             _ExportList.Sort()
 
             For Each o As ExportObject In _ExportList
-                ' Invoice still holds the last invoice of the loop, so every line carries that
-                ' invoice's finalize date.
-                tio.AddExportLine(Invoice, o)
+                tio.AddExportLine(CType(_ExportInvoices(o), Invoice), o)
             Next
 
             tio.ExportFile(StreamExport)

@@ -40,6 +40,7 @@ Public Class SelridexIO
     ''' </summary>
     Dim _ExportHash As New Hashtable
     Dim _ExportList As New ArrayList
+    Dim _ExportInvoices As New Hashtable
 
     Protected Overrides Function ProcessImportLine(ByVal Line As String, ByVal LineNumber As Integer) As String
         Dim NewLine As String
@@ -82,7 +83,7 @@ Public Class SelridexIO
                 FirstName = ListOfTerms(2)
             End If
             If ListOfTerms.Length > 3 Then
-                Select Case ListOfTerms(2).ToUpper.Trim
+                Select Case ListOfTerms(3).ToUpper.Trim
                     Case "JR", "SR", "II", "III", "IV", "V"
                         SurName = ListOfTerms(3)
                     Case Else
@@ -238,6 +239,7 @@ Public Class SelridexIO
                         If Not _ExportHash.Contains(ResidentExport.EntityID & "|" & Invoice.Reference) Then
                             _ExportHash.Add(ResidentExport.EntityID & "|" & Invoice.Reference, ResidentExport)
                             _ExportList.Add(ResidentExport)
+                            _ExportInvoices.Add(ResidentExport, Invoice)
                         End If
                     Next
                 End If
@@ -246,7 +248,7 @@ Public Class SelridexIO
 
             _ExportList.Sort()
             For Each RE In _ExportList
-                ExportResidents.AddExportLine(Invoice, RE)
+                ExportResidents.AddExportLine(CType(_ExportInvoices(RE), Invoice), RE)
             Next
             ExportResidents.ExportFile(StreamExport)
         End If

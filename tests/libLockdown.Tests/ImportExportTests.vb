@@ -608,4 +608,51 @@ Public Class ImportExportTests
         Assert.Equal(#3/14/1985#, Residents(0).Birthday)
     End Sub
 
+    ''' <summary>
+    ''' The invoice range export for Selridex: each resident's line ends with the date of his own
+    ''' invoice.
+    ''' </summary>
+    <Fact>
+    Public Sub SelridexRangeExportDatesEachLineByItsOwnInvoice()
+        Dim Entities As New FinancialEntityList
+        Dim Lines As New InvoiceDetailList
+        Dim IDs As New List(Of String)
+        Dim Ends As New Dictionary(Of String, String)
+        For Each Day As Date In {New Date(2026, 3, 2), New Date(2026, 3, 5)}
+            Dim Resident As FinancialEntity = Entities.NewEntity
+            Resident.EntityGroup = FinancialEntity.EntityGroupEnum.Resident
+            Resident.ResidentIDString = "S" & Guid.NewGuid.ToString("N").Substring(0, 6)
+            Resident.LastName = "SALE"
+            Resident.OpenEntity(Globals.GlobalSettings.Database, 0, Transaction.AddTypeEnum.Cash, "")
+            Dim Invoice As New Invoice With {.Reference = "SX-" & Guid.NewGuid.ToString("N").Substring(0, 6)}
+            Invoice.DBNew()
+            Dim d As InvoiceDetail = Lines.NewInvoiceDetail
+            d.InvoiceID = Invoice.InvoiceID
+            d.OrderEntityID = Resident.EntityID
+            d.QtyOrdered = 1
+            d.QtyShipped = 1
+            d.ResidentPrice = 250
+            d.DateFinalized = Day
+            d.CalculateTotals()
+            Lines.DBUpdate()
+            Dim Posting As Transaction = New TransactionList().NewTransaction
+            Posting.DatePosted = Day
+            Invoice.FinalizeInvoice(Posting)
+            IDs.Add(CStr(Invoice.InvoiceID))
+            Ends.Add(Resident.ResidentIDString, Day.ToString("yyyyMMdd"))
+        Next
+
+        Dim Range As New InvoiceList
+        Range.DBFind(InvoiceList.DBFindEnum.ByMultipleInvoiceIDs, String.Join(",", IDs))
+        Dim Export As New MemoryStream
+        Dim IO As New SelridexIO
+        IO.ExportLANDAVELFile(Range, Export)
+
+        Dim Written() As String = System.Text.Encoding.UTF8.GetString(Export.ToArray).Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
+        Assert.Equal(2, Written.Length)
+        For Each Line As String In Written
+            Assert.EndsWith(Ends(Line.Substring(0, 7)), Line)
+        Next
+    End Sub
+
 End Class
