@@ -156,13 +156,11 @@ Public Class clCiscoCalrevelImport
             End If
         End If
         If CurImport.HasAddress Then
-            ' _Contacts is reused for every line. The first contact found for the entity is taken
-            ' whatever its type, and it is then forced to Primary.
+            ' _Contacts is reused for every line. The first Primary contact found for the entity is
+            ' taken; when there is none, a new Primary contact is created.
             _Contacts.DBFind(ContactList.DBFindEnum.ByEntityID, Entity.EntityID)
-            Dim curContact As Contact
-            If _Contacts.Count > 0 Then
-                curContact = _Contacts(0)
-            Else
+            Dim curContact As Contact = _Contacts.FindPrimary()
+            If curContact Is Nothing Then
                 curContact = _Contacts.NewContact
             End If
             curContact.EntityID = Entity.EntityID
@@ -201,8 +199,9 @@ Public Class clCiscoCalrevelImport
 
         RetVal.HasAddress = False
         ' CLng drops leading zeros, so "000000012345" is stored as "12345". A blank or non-numeric
-        ' field throws InvalidCastException.
-        RetVal.ResidentID = CStr(CLng(Line.Substring(CiscoImportFormat.ResidentID_Start, CiscoImportFormat.ResidentID_Length).Trim))
+        ' field leaves the ID blank, so the line is skipped.
+        Dim rawID As String = Line.Substring(CiscoImportFormat.ResidentID_Start, CiscoImportFormat.ResidentID_Length).Trim
+        If IsNumeric(rawID) Then RetVal.ResidentID = CStr(CLng(rawID)) Else RetVal.ResidentID = ""
         If RetVal.ResidentID = "" Then Return RetVal
         RetVal.SSNString = Line.Substring(CiscoImportFormat.SSN_Start, CiscoImportFormat.SSN_Length).Trim
         RetVal.PrisonerStatus = Line.Substring(CiscoImportFormat.Status_Start, CiscoImportFormat.Status_Length).Trim

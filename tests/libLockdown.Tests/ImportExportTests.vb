@@ -655,4 +655,32 @@ Public Class ImportExportTests
         Next
     End Sub
 
+    ''' <summary>
+    ''' The Calrevel conversion brings a home address for a resident whose only contact is an
+    ''' alternate one: that contact keeps its address.
+    ''' </summary>
+    <Fact>
+    Public Sub CalrevelConversionKeepsTheAlternateContactOfAResident()
+        Dim Resident As FinancialEntity = New FinancialEntityList().NewEntity
+        Resident.EntityGroup = FinancialEntity.EntityGroupEnum.Resident
+        Resident.ResidentIDString = "880011"
+        Resident.LastName = "CASH"
+        Resident.OpenEntity(Globals.GlobalSettings.Database, 0, Transaction.AddTypeEnum.Cash, "")
+        Dim Alternate As Contact = New ContactList().NewContact
+        Alternate.EntityID = Resident.EntityID
+        Alternate.Type = Contact.ContactType.Alternate
+        Alternate.HomeStreet = "9 ELM ST"
+        Alternate.DBNew()
+
+        ' Status, ID at 13, names at 40, then house number at 127, street at 135, city, state, ZIP.
+        Dim FileName As String = Path.Combine(_Folder, "calrevel.txt")
+        File.WriteAllLines(FileName, {"A".PadRight(13) & "000000880011".PadRight(27) & "CASH".PadRight(19) & "CARL".PadRight(68) & "12".PadRight(8) & "OAK ST".PadRight(25) & "TOWN".PadRight(19) & "KS66000"})
+        Dim Conversion As New clCalrevelResidentConversion With {.FileName = FileName}
+        Conversion.Import()
+
+        Dim Contacts As New ContactList
+        Contacts.DBFind(True, ContactList.DBFindEnum.ByEntityIDAndType, Resident.EntityID, Contact.ContactType.Alternate)
+        Assert.Equal("9 ELM ST", Assert.Single(Contacts).HomeStreet.Trim)
+    End Sub
+
 End Class
