@@ -306,7 +306,7 @@ Public Class SELROLORKioskTransactionIO
             ' Semicolons and CRLF are removed so the comment cannot split into extra fields or
             ' lines.
             _FileContents.Append(_KioskTrans.Comment.Replace(";", "").Replace(vbCrLf, "") & ";")
-            _FileContents.Append(StripSeparator(_KioskTrans.Depositor) & ";")
+            _FileContents.Append(StripSemiColon(_KioskTrans.Depositor) & ";")
             _FileContents.Append(Convert.ToBase64String(_KioskTrans.CCNumber) & ";")
             _FileContents.Append(_KioskTrans.CCAuthorization & ";")
             _FileContents.Append(_KioskTrans.CCLocation & ";")
@@ -320,14 +320,14 @@ Public Class SELROLORKioskTransactionIO
             _FileContents.Append(_KioskTrans.GUID & ";")
             _FileContents.Append(_KioskTrans.OtherFee & ";")
             _FileContents.Append(_KioskTrans.PhoneAccount & ";")
-            _FileContents.Append(StripSeparator(_KioskTrans.DepositorFirstName) & ";")
-            _FileContents.Append(StripSeparator(_KioskTrans.DepositorLastName) & ";")
-            _FileContents.Append(StripSeparator(_KioskTrans.Address) & ";")
-            _FileContents.Append(StripSeparator(_KioskTrans.Address2) & ";")
-            _FileContents.Append(StripSeparator(_KioskTrans.City) & ";")
-            _FileContents.Append(StripSeparator(_KioskTrans.State) & ";")
-            _FileContents.Append(StripSeparator(_KioskTrans.ZIP) & ";")
-            _FileContents.Append(StripSeparator(_KioskTrans.LastExportError) & ";")
+            _FileContents.Append(StripSemiColon(_KioskTrans.DepositorFirstName) & ";")
+            _FileContents.Append(StripSemiColon(_KioskTrans.DepositorLastName) & ";")
+            _FileContents.Append(StripSemiColon(_KioskTrans.Address) & ";")
+            _FileContents.Append(StripSemiColon(_KioskTrans.Address2) & ";")
+            _FileContents.Append(StripSemiColon(_KioskTrans.City) & ";")
+            _FileContents.Append(StripSemiColon(_KioskTrans.State) & ";")
+            _FileContents.Append(StripSemiColon(_KioskTrans.ZIP) & ";")
+            _FileContents.Append(StripSemiColon(_KioskTrans.LastExportError) & ";")
             _FileContents.Append(_KioskTrans.PhoneProviderID & ";")
             _FileContents.Append(_KioskTrans.DepositorPhone & ";")
             ' The 39th field is the facility kiosk code from user settings, not a transaction
@@ -342,8 +342,4 @@ Public Class SELROLORKioskTransactionIO
 
     End Sub
 
-    Private Shared Function StripSeparator(ByVal Value As String) As String
-        If Value Is Nothing Then Return Value
-        Return Value.Replace(";", "")
-    End Function
 End Class

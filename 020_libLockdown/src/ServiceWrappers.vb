@@ -504,8 +504,7 @@ Public Class ServiceWrappers
       sb.Append("</transaction>" & vbCrLf)
 
       Dim txt As New System.Text.UTF8Encoding
-      ReDim bytes(txt.GetByteCount(sb.ToString) - 1)
-      Buffer.BlockCopy(txt.GetBytes(sb.ToString), 0, bytes, 0, bytes.Length)
+      bytes = txt.GetBytes(sb.ToString)
       bResponse = oClient.UploadData(Endpoint, bytes)
       ' The reply is decoded as UTF-8. LoadXml throws an XmlException if the reply is empty or not
       ' well-formed XML.

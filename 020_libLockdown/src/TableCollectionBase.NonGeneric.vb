@@ -106,11 +106,7 @@ Public Class TableCollectionBase
         Dim rSelect() As DataRow
         Dim row As DataRow
 
-        If Not SelectRows Then
-            rSelect = _Basetable.Select(filter, "", RowState)
-        Else
-            rSelect = _Basetable.Select(filter, "", RowState)
-        End If
+        rSelect = _Basetable.Select(filter, "", RowState)
 
         For Each row In rSelect
             ds.Tables(0).ImportRow(row)

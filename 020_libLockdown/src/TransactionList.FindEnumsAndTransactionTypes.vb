@@ -816,7 +816,6 @@ Public Class TransactionTypesList
             If row.TransactionTypeID = value.TransactionTypeID Then
                 _table.Rows.Remove(row)
                 Return True
-                Exit For
             End If
         Next
         Return False
