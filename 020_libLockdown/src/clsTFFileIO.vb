@@ -647,7 +647,7 @@ Public Class SmartResidentIO
             End If
 
         End If
-        ' StreetAddr is Nothing for lines of 13 or fewer fields, and those lines leave
+        ' StreetAddr is Nothing for lines of 17 or fewer fields, and those lines leave
         ' contacts untouched. Address parts are stored untrimmed. This runs after OpenEntity,
         ' so a new account is opened before its EntityID is used to find or create the primary
         ' contact.
@@ -702,14 +702,16 @@ Public Class SmartResidentIO
         oneImportLine.Location1 = strArray(TFSmartResidentFormat.Location1)
         oneImportLine.Location2 = strArray(TFSmartResidentFormat.Location2)
         oneImportLine.Location3 = strArray(TFSmartResidentFormat.Location3)
-        ' A length over 13 also reads indexes 14 through 17, so a line of 14 to 17 fields
-        ' throws IndexOutOfRangeException.
+        ' Address fields are read only when all four are present, that is, more than 17
+        ' fields.
         If strArray.Length > 13 Then ' Inmate location 4 is used for the booth #.   Only set if present.
             oneImportLine.Location4 = strArray(TFSmartResidentFormat.Location4)
-            oneImportLine.StreetAddr = strArray(TFSmartResidentFormat.StreetAddr)
-            oneImportLine.CityAddr = strArray(TFSmartResidentFormat.CityAddr)
-            oneImportLine.StateAddr = strArray(TFSmartResidentFormat.StateAddr)
-            oneImportLine.ZIPAddr = strArray(TFSmartResidentFormat.ZIPAddr)
+            If strArray.Length > 17 Then
+                oneImportLine.StreetAddr = strArray(TFSmartResidentFormat.StreetAddr)
+                oneImportLine.CityAddr = strArray(TFSmartResidentFormat.CityAddr)
+                oneImportLine.StateAddr = strArray(TFSmartResidentFormat.StateAddr)
+                oneImportLine.ZIPAddr = strArray(TFSmartResidentFormat.ZIPAddr)
+            End If
         End If
         If strArray.Length > 18 Then ' May only be populated if UI option is enabled to utilize this.
             oneImportLine.ReferenceID = strArray(TFSmartResidentFormat.ReferenceID)
