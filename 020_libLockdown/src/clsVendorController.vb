@@ -123,7 +123,7 @@ Public Class CalbemexServiceWrapper
     End Function
 
     Public Function GetAccountInformation(SecToken As String, Endpoint As String, TransactionId As String, TransactionTS As Date, UserName As String, CustomerId As String, Site_Prov_ID As String, AccountNumber As String, AccountPIN As String, LastName As String, FirstName As String) As GetAccountInformationResponse1 Implements ICalbemexService.GetAccountInformation
-        Return _WS.GetAccountInformation(SecToken, Endpoint, TransactionId, TransactionTS, UserName, CustomerId, "", AccountNumber, _
+        Return _WS.GetAccountInformation(SecToken, Endpoint, TransactionId, TransactionTS, UserName, CustomerId, Site_Prov_ID, AccountNumber, _
             AccountPIN, LastName, FirstName, "", False, False, GetServiceAnswerComponents(Of AnswerComponents)(Creds))
     End Function
 
