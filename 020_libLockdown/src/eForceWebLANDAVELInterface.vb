@@ -50,8 +50,8 @@ Public Class eForceWebLANDAVELInterface
         '------------------------------------------------------------------------------
         _Residents.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident)
 
-        zResult = client.GetInmateReport(GlobalSettings.UserOptions.eForceWebInterfacePassKey(""))
         System.Net.ServicePointManager.CertificatePolicy = New CertificatePolicyAcceptValid()
+        zResult = client.GetInmateReport(GlobalSettings.UserOptions.eForceWebInterfacePassKey(""))
 
         xmlDoc.LoadXml(zResult)
         inmateNodes = xmlDoc.GetElementsByTagName("Inmate")
@@ -113,6 +113,7 @@ Public Class eForceWebLANDAVELInterface
         Try
             Me.CloseInactive()
         Catch ex As Exception
+            EventLogEntry(Me.GetType, "eForce Resident Error Closing Inactive Residents: " & ex.ToString & vbNewLine & ex.StackTrace, EventLogType.Error)
         End Try
 
         If _Updated + _Closed + _Opened > 0 Then
