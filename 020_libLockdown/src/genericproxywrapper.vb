@@ -16,9 +16,8 @@ Public Class GenericProxyWrapper
     ''' </summary>
     Public Function GetHttpStream(Token As String, URL As String) As MemoryStream Implements IGenericProxyService.GetHttpStream
         Dim ByteStrings = _WS.GetHttpStream(Token, URL, GetServiceAnswerComponents(Of GenericProxy.AnswerComponents)(Creds))
-        ' ASCII maps each character to one byte. Any character outside ASCII becomes '?' (byte
-        ' 63).
-        Dim ByteArray() As Byte = Encoding.ASCII.GetBytes(ByteStrings)
+        ' UTF-8 encodes every character of the string, so no character is replaced with '?'.
+        Dim ByteArray() As Byte = Encoding.UTF8.GetBytes(ByteStrings)
         ' The new stream starts at position 0, so it can be read at once. The caller owns it
         ' and disposes it.
         Dim ReadStream As New IO.MemoryStream(ByteArray)
