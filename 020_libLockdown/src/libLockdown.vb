@@ -61,7 +61,7 @@ Public Class FenbedexGenericResidentImport
         Resident = _ActiveInmates.Find(FinancialEntityList.FindEnum.ByResidentIDString, LineData.InmateID.Trim)
 
         If Resident Is Nothing Then
-            Resident = _ActiveInmates.Find(FinancialEntityList.FindEnum.ByBookingNumber, LineData.InternalBookingID.Trim)
+            Resident = _ActiveInmates.Find(FinancialEntityList.FindEnum.ByBookingNumber, If(LineData.InternalBookingID.Length = 0, LineData.InmateID.Trim, LineData.InternalBookingID.Trim))
         End If
         If Resident Is Nothing Then
             ResidentsToMatch.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, LineData.InmateID.Trim)
@@ -163,6 +163,7 @@ Public Class FenbedexGenericResidentImport
 
     Protected Overrides Function BeforeImport() As String
         _Contacts.DBFind(ContactList.DBFindEnum.AllForActiveEntities)
+        _ActiveInmates.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident)
     End Function
 
     Protected Overrides Function AfterImport() As String
@@ -201,7 +202,7 @@ Public Class FenbedexGenericResidentImport
         If Resident Is Nothing Then
             RetVal = False
         Else
-            If String.Compare(Resident.BookingID, LineData.InternalBookingID, True) = 0 AndAlso String.Compare(Resident.ResidentIDString, LineData.InmateID, True) = 0 AndAlso _
+            If String.Compare(Resident.BookingID, If(LineData.InternalBookingID.Length = 0, LineData.InmateID.Trim, LineData.InternalBookingID), True) = 0 AndAlso String.Compare(Resident.ResidentIDString, LineData.InmateID, True) = 0 AndAlso _
                 String.Compare(Resident.FirstName, LineData.FirstName, True) = 0 AndAlso String.Compare(Resident.LastName, LineData.LastName, True) = 0 AndAlso _
                 String.Compare(Resident.MiddleName, LineData.MiddleName, True) = 0 AndAlso String.Compare(Resident.Location1, LineData.Location1, True) = 0 AndAlso _
                 String.Compare(Resident.Location2, LineData.Location2, True) = 0 AndAlso String.Compare(Resident.Location3, LineData.Location3, True) = 0 AndAlso _
@@ -222,14 +223,13 @@ Public Class FenbedexGenericResidentImport
 
         End If
 
-        ' This mirrors the mapping in ProcessImportLine: file level 1 means 4 and level 0
-        ' means the default. Other levels are not checked here, although ProcessImportLine
-        ' would set them to the default.
+        ' This mirrors the mapping in ProcessImportLine: file level 1 means 4 and every
+        ' other level means the default.
         If LineData.PrivilegeLevel = 1 Then
             If Not Resident.PrivilegeLevel = 4 Then
                 RetVal = False
             End If
-        ElseIf LineData.PrivilegeLevel = 0 Then
+        Else
             If Not Resident.PrivilegeLevel = GlobalSettings.UserOptions.DefaultPrivilegeLevel() Then
                 RetVal = False
             End If
