@@ -216,11 +216,21 @@ Public Class PRITANIXInmateInterface
             If _Agencies IsNot Nothing Then
                 If _Agencies.Contains(cont.HeldForAgency) Then
                     If _FederalInmateRestriction IsNot Nothing Then
-                        Dim newra As New RestrictionAssignment
-                        newra.RestrictionID = _FederalInmateRestriction.RestrictionID
-                        newra.EntityID = cont.EntityID
-                        newra.IsAutoRemove = False
-                        newra.DBNew()
+                        Dim flex As New RestrictionAssignmentList
+                        Dim HasActive As Boolean = False
+                        flex.DBFind(RestrictionAssignmentList.DBFindEnum.ByEntityIDActive, cont.EntityID)
+                        For Each ExRa As RestrictionAssignment In flex
+                            If ExRa.RestrictionID = _FederalInmateRestriction.RestrictionID Then
+                                HasActive = True
+                            End If
+                        Next
+                        If Not HasActive Then
+                            Dim newra As New RestrictionAssignment
+                            newra.RestrictionID = _FederalInmateRestriction.RestrictionID
+                            newra.EntityID = cont.EntityID
+                            newra.IsAutoRemove = False
+                            newra.DBNew()
+                        End If
                     End If
                 Else
                     ' The resident's agency is not in the federal list, so any active assignment
