@@ -502,7 +502,7 @@ Public Module modMisc
     Public Function MapSharedFolderCredentials()
 
         Dim netInfo As New ProcessStartInfo
-        Dim netProcess As New Process
+        Using netProcess As New Process
         netInfo.FileName = "net"
         ' net use takes the share, then the password, then /user:. Each value is quoted as a
         ' single argument.
@@ -518,6 +518,7 @@ Public Module modMisc
         If netProcess.ExitCode <> 0 Then
             Throw New System.Exception("Could not map credentials to the shared folder: " & netProcess.StandardError.ReadToEnd)
         End If
+        End Using
 
     End Function
 
@@ -589,7 +590,7 @@ Public Module modMisc
             Case modMisc.MassDisplayFormat.Ounce
                 OutputMass = DisplayMass
             Case modMisc.MassDisplayFormat.Pound
-                OutputMass = DisplayMass / 16
+                OutputMass = DisplayMass * 16
             Case modMisc.MassDisplayFormat.Gram
                 OutputMass = DisplayMass / 28.349
             Case modMisc.MassDisplayFormat.Kilogram
@@ -1052,7 +1053,7 @@ Public Module modMisc
     ''' <param name="Time">24 hour time value without minutes (0-23)</param>
     ''' <returns>DateTime of the next occurance of Day + Time</returns>
     Public Function CalculateNextDayOfWeek(ByVal Day As DayOfWeek, ByVal Time As Integer) As DateTime
-        Dim Result As DateTime = DateTime.Today
+        Dim Result As DateTime = DateToday()
         Result = Result.AddHours(Time)
         Dim DayAdder As Integer = 0
         ' Example: now is Wednesday (3) and Day is Monday (1). 1 - 3 = -2 becomes 5 days ahead, at
