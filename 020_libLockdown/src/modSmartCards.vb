@@ -270,7 +270,7 @@ Public Module modSmartCards
 
         If Validate Then
             ' String.Compare with two arguments is case-sensitive and uses the current culture.
-            If String.Compare(rpCard.ItemNumber, sTokens(5)) <> 0 Then
+            If rpCard Is Nothing OrElse String.Compare(rpCard.ItemNumber, sTokens(5)) <> 0 Then
                 EventLogEntry(GetType(modSmartCards), "The card number belonging to " & Resident.DisplayNameID & " does not match " & sTokens(5), EventLogType.Error)
                 Status = ISmartCard.LoadCardStatusEnum.CardMisMatch
                 Return False
