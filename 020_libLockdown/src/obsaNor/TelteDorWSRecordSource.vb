@@ -34,29 +34,29 @@ Namespace Global.libLockdown
                 If resp.Inmates IsNot Nothing AndAlso resp.Response.IsValid Then
 
                     For Each resi As WSInmate In resp.Inmates
-                        ' Every field calls ToString, so a Nothing field throws here. That inmate
-                        ' is logged by account id and skipped, and the rest still import.
+                        ' A Nothing field becomes an empty string. If building the record throws,
+                        ' that inmate is logged by account id and skipped, and the rest still import.
                         Try
                             Dim currentResi As New ArrayList()
-                            currentResi.Add(resi.AccountId.ToString)
-                            currentResi.Add(resi.BookingId.ToString)
-                            currentResi.Add(resi.IsActive.ToString)
-                            currentResi.Add(resi.Balance.ToString)
-                            currentResi.Add(resi.FirstName.ToString)
-                            currentResi.Add(resi.MiddleName.ToString)
-                            currentResi.Add(resi.LastName.ToString)
-                            currentResi.Add(resi.Location.ToString)
-                            currentResi.Add(resi.DOB.ToString)
-                            currentResi.Add(resi.Race.ToString)
-                            currentResi.Add(resi.Gender.ToString)
-                            currentResi.Add(resi.Address1.ToString)
-                            currentResi.Add(resi.City.ToString)
-                            currentResi.Add(resi.State.ToString)
-                            currentResi.Add(resi.Zip.ToString)
-                            currentResi.Add(resi.Phone.ToString)
-                            currentResi.Add(resi.PIN.ToString)
-                            currentResi.Add(resi.DateArrived.ToString)
-                            currentResi.Add(resi.InmateId.ToString)
+                            currentResi.Add(FieldText(resi.AccountId))
+                            currentResi.Add(FieldText(resi.BookingId))
+                            currentResi.Add(FieldText(resi.IsActive))
+                            currentResi.Add(FieldText(resi.Balance))
+                            currentResi.Add(FieldText(resi.FirstName))
+                            currentResi.Add(FieldText(resi.MiddleName))
+                            currentResi.Add(FieldText(resi.LastName))
+                            currentResi.Add(FieldText(resi.Location))
+                            currentResi.Add(FieldText(resi.DOB))
+                            currentResi.Add(FieldText(resi.Race))
+                            currentResi.Add(FieldText(resi.Gender))
+                            currentResi.Add(FieldText(resi.Address1))
+                            currentResi.Add(FieldText(resi.City))
+                            currentResi.Add(FieldText(resi.State))
+                            currentResi.Add(FieldText(resi.Zip))
+                            currentResi.Add(FieldText(resi.Phone))
+                            currentResi.Add(FieldText(resi.PIN))
+                            currentResi.Add(FieldText(resi.DateArrived))
+                            currentResi.Add(FieldText(resi.InmateId))
 
                             outList.Add(New libLockdown.GenericImport.UnparsedRecord(currentResi.ToArray(GetType(String))))
                         Catch ex As Exception
@@ -93,6 +93,13 @@ Namespace Global.libLockdown
                 Call modMisc.EventLogEntry(Me.GetType, "TelteDor Resident Import: " & ex.ToString, EventLogType.Error)
             End Try
             Return outList
+        End Function
+
+        Private Function FieldText(ByVal value As Object) As String
+            If value Is Nothing Then
+                Return ""
+            End If
+            Return value.ToString
         End Function
 
     End Class
