@@ -286,12 +286,12 @@ Public Class TiburonIO
 
         ' Parse the DOB Field
         Dim DateString As String = Data(TiburonResidentFormat.DOB).Trim(Chr(34))
-        ' Only an exact 8-character yyyyMMdd value is parsed. ParseExact throws on 8 characters
-        ' that are not a valid date. Otherwise DOB stays Nothing and the birthday is left
-        ' unchanged.
-        If DateString.Length = 8 Then
+        ' Only an exact 8-character yyyyMMdd value that forms a valid date is used. Otherwise DOB
+        ' stays Nothing and the birthday is left unchanged.
+        Dim ParsedDOB As DateTime
+        If DateString.Length = 8 AndAlso DateTime.TryParseExact(DateString, "yyyyMMdd", DateTimeFormatInfo.InvariantInfo, DateTimeStyles.None, ParsedDOB) Then
             ' Use exact parsing to avoid OAE (while preserving leading zeros).
-            Inmate.DOB = DateTime.ParseExact(DateString, "yyyyMMdd", DateTimeFormatInfo.InvariantInfo)
+            Inmate.DOB = ParsedDOB
         End If
 
         ' Parse the BookInDate field.  Concatenate date and time fields before parsing
