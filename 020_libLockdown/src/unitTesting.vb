@@ -115,6 +115,7 @@ Partial Public Class UnitTest
         Dim SavedRegistry As clDatabase.Registry = GlobalSettings.Registry
         Dim OldFacility As Facility = GlobalSettings.CurrentFacility
         Dim OldServiceUser As Boolean = GlobalSettings.CurrentUser.IsServiceUser
+        Dim bTestingStarted As Boolean = False
 
         Try
             ' This is set before any cleanup and always cleared in the Finally, even when a step
@@ -154,6 +155,7 @@ Partial Public Class UnitTest
             ' The script is read before the database enters test mode, so an unreadable file
             ' throws before StartUnitTesting is ever called.
             _Database.StartUnitTesting()
+            bTestingStarted = True
 
             For Each strLine In fileLines
                 ParseStep(strLine)
@@ -171,11 +173,13 @@ Partial Public Class UnitTest
                     RaiseEvent TransactionStillActive()
                 End If
                 _Database.SaveUnitTesting()
+                bTestingStarted = False
             Else
                 If _Database.TransactionInProgress Then
                     RaiseEvent TransactionStillActive()
                 End If
                 _Database.StopUnitTesting()
+                bTestingStarted = False
                 'if we've kept the changes of a unit test, the period start date can't change.
                 GlobalSettings.LoadPeriodStartDate()
             End If
@@ -199,11 +203,14 @@ Partial Public Class UnitTest
             ' _iCurrentStep is 1-based and is bumped after every line, so three lines leave it at
             ' 4 and report 3.
             OutStepCount = _iCurrentStep - 1
+        Finally
+            If bTestingStarted Then
+                _Database.StopUnitTesting()
+            End If
             'restore our registry/facility
             GlobalSettings.Registry = SavedRegistry
             GlobalSettings.CurrentFacility = OldFacility
             GlobalSettings.CurrentUser.IsServiceUser = OldServiceUser
-        Finally
             ServiceWrappers.UnitTesting = False
         End Try
 
@@ -228,8 +235,11 @@ Partial Public Class UnitTest
         ' already be a full path or relative to the working directory.
         fileInfo = New System.IO.FileInfo(_filename)
         textReader = fileInfo.OpenText()
-        buffer = textReader.ReadToEnd()
-        textReader.Close()
+        Try
+            buffer = textReader.ReadToEnd()
+        Finally
+            textReader.Close()
+        End Try
 
         ' Splitting on Cr alone leaves the Lf of a CrLf pair at the start of the next element, and
         ' a trailing Cr yields an empty last element; every element, empty or not, is passed to
