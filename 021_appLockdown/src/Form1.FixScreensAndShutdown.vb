@@ -52,7 +52,9 @@ Partial Public Class Form1
             _ucVoidTransaction.Start()
             Cursor = Cursors.Default
         Catch ex As Exception
-
+            Cursor = Cursors.Default
+            EventLogEntry(Me.GetType, "Error showing the void transaction screen.", EventLogType.[Error], ex)
+            MsgBox("Unable to show the void transaction screen.")
         End Try
     End Sub
 
