@@ -111,14 +111,14 @@ Partial Public Class Form1
                 Dim secondsIdle As Integer = GetIdleSeconds()
                 Dim secondsToIdle As Integer = 60 * GlobalSettings.UserOptions.LogoffMinutes()
 
-                ' With LogoffMinutes at 10 the limit is 600 seconds. The warning shows from 550
+                ' With LogoffMinutes at 10 the limit is 600 seconds. The warning shows from 540
                 ' idle seconds and the form closes after 600. A value of 0 or less turns this off.
                 If secondsIdle > secondsToIdle Then 'logoff user
                     ' The flag is set before Close because Close raises the closing events
                     ' synchronously.
                     _bImmediateClose = True
                     Me.Close()
-                ElseIf secondsIdle >= (secondsToIdle - 50) Then
+                ElseIf secondsIdle >= (secondsToIdle - 60) Then
                     MsgBox("Warning:  Automatic logoff in one minute..." & vbCrLf & vbCrLf & "Click OK to cancel.", MsgBoxStyle.Exclamation, "Automatic Logoff")
                 End If
             End If 'logoff
