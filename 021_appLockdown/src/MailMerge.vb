@@ -18,7 +18,7 @@ Public Class MailMerge
         ' Only the first template loaded stays. Once the stream exists, later calls change
         ' _TemplateFile but not the content. Copying into memory releases the file at once.
         If _TemplateFile <> String.Empty AndAlso (IsNothing(_TemplateFileStream) = True) Then
-            Using myFilestream As New IO.FileStream(Value, IO.FileMode.Open)
+            Using myFilestream As New IO.FileStream(Value, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
                 _TemplateFileStream = New IO.MemoryStream
                 myFilestream.CopyTo(_TemplateFileStream)
                 _TemplateFileStream.Position = 0
@@ -84,7 +84,7 @@ Public Class MailMerge
         ' Up to five attempts are made, two seconds apart.
         While myFileRead = False And myIterations < 5
             Try
-                myReader = New IO.StreamReader(_TemplateFileStream)
+                myReader = New IO.StreamReader(New IO.MemoryStream(_TemplateFileStream.ToArray()))
                 myFileRead = True
             Catch ex As Exception
                 myIterations += 1
@@ -92,10 +92,11 @@ Public Class MailMerge
             End Try
         End While
         Try
+            _FileString.Length = 0
             _FileString.Append(myReader.ReadToEnd)
         Finally
-            ' Closing the reader also closes the template stream, so MergeFields can run only once
-            ' per instance.
+            ' The reader works on a copy of the template, so closing it leaves the template
+            ' stream usable for later calls.
             If myReader IsNot Nothing Then myReader.Close()
         End Try
         ' Replace changes every occurrence. A new placeholder must not be a prefix of one replaced
