@@ -94,11 +94,11 @@ Public Class PriorityHistoryEditControlModifier
         For Each pic As ucPictureBox In _HistoryControls
             ' An icon shows only while its target control is visible. This is checked only when
             ' the mode changes.
-            pic.Visible = pic.DataValue.Visible AndAlso Me._DisplayMode = DisplayModes.History
+            pic.Visible = pic.DataValue.Visible AndAlso Not _ControlsToIgnore.Contains(pic.DataValue.Name) AndAlso Me._DisplayMode = DisplayModes.History
         Next
 
         For Each pic As ucPictureBox In _PriorityEditControls
-            pic.Visible = pic.DataValue.Visible AndAlso Me._DisplayMode = DisplayModes.PriorityEdit
+            pic.Visible = pic.DataValue.Visible AndAlso Not _ControlsToIgnore.Contains(pic.DataValue.Name) AndAlso Me._DisplayMode = DisplayModes.PriorityEdit
         Next
 
     End Sub
@@ -208,6 +208,7 @@ Public Class PriorityHistoryEditControlModifier
             Case clDatabase.Registry.Priority.Facility
                 PictureBox.Image = PriorityFacilityImage
         End Select
+        frmEditPriority.Dispose()
 
     End Sub
 
