@@ -155,10 +155,10 @@ Public Class ReportFunctions
         ' A window receipt's section 1 skips all balance rows, so TotalDebt stays 0 and no
         ' TOTAL DEBT line is added for it.
         If Not IsWindowReceipt Or Section > 1 Then
-            ' The minutes part of the gap decides the baseline. When it exceeds 5, changes are
+            ' The whole gap in minutes decides the baseline. When it exceeds 5, changes are
             ' counted from the main transaction; otherwise they are counted from the last
             ' transaction.
-            If LastTransDate.Subtract(MainTransaction.DatePosted).Minutes > 5 Then
+            If LastTransDate.Subtract(MainTransaction.DatePosted).TotalMinutes > 5 Then
                 AccountChanges.SinceDate = MainTransaction.DatePosted
                 AccountChanges.SinceTransactionID = MainTransaction.TransactionID
             Else
@@ -239,7 +239,7 @@ Public Class ReportFunctions
                         Case libLockdown.AccountList.AccountType.LIAB_RESIDENT_BALANCES
                             ' VB evaluates And before Or. A zero ledger row is shown for any
                             ' sub-account except held (3) on the transaction's bank account.
-                            If Account.Balance <> 0 Or Account.BankAccountID = MainTransaction.BankAccountID And Not Account.SubAccountKey = 3 Then
+                            If AcctBalance <> 0 Or Account.BankAccountID = MainTransaction.BankAccountID And Not Account.SubAccountKey = 3 Then
                                 If FirstTime Then
                                     AccountsString.Append(vbNewLine)
                                     BalancesString.Append(vbNewLine)
