@@ -208,8 +208,12 @@ Partial Public Class frmAdminOptions
                         f.DBFind(True, FinancialEntityList.DBFindEnum.EntityName, cmbImportDebtFund.SelectedItem.DataValue, True)
                         ' The first entity whose name matches the selected fund is used as the
                         ' debt fund.
-                        resConv.DebtFund = f.Item(0)
-                        doImport = True
+                        If f.Count > 0 Then
+                            resConv.DebtFund = f.Item(0)
+                            doImport = True
+                        ElseIf MessageBox.Show("Unless you specify a debt fund, all negative balances will be thrown away.  Are you sure?", "Lockdown", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Yes Then
+                            doImport = True
+                        End If
                     End If
                     If doImport Then
                         Try
@@ -235,8 +239,8 @@ Partial Public Class frmAdminOptions
                     Else
                         Dim f As New FinancialEntityList
                         f.DBFind(True, FinancialEntityList.DBFindEnum.EntityName, cmbImportDebtFund.SelectedItem.DataValue, True)
-                        resConv.DebtFund = f.Item(0)
                         Try
+                            resConv.DebtFund = f.Item(0)
                             resConv.Import()
                             MsgBox("Resident import complete.", MsgBoxStyle.Information)
 
@@ -260,8 +264,12 @@ Partial Public Class frmAdminOptions
                     Else
                         Dim f As New FinancialEntityList
                         f.DBFind(True, FinancialEntityList.DBFindEnum.EntityName, cmbImportDebtFund.SelectedItem.DataValue, True)
-                        resConv.DebtFund = f.Item(0)
-                        doImport = True
+                        If f.Count > 0 Then
+                            resConv.DebtFund = f.Item(0)
+                            doImport = True
+                        ElseIf MessageBox.Show("Unless you specify a debt fund, all negative balances will be thrown away.  Are you sure?", "Lockdown", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Yes Then
+                            doImport = True
+                        End If
                     End If
                     If doImport Then
                         Try
