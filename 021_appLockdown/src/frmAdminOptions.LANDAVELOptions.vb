@@ -273,6 +273,8 @@ Partial Public Class frmAdminOptions
         LANDAVELInterface = New ClbItem
         LANDAVELInterface.DisplayText = "Portage"
         LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.Portage
+        Interfaces.Add(LANDAVELInterface)
+
         LANDAVELInterface = New ClbItem
         LANDAVELInterface.DisplayText = "TextData"
         LANDAVELInterface.DataValue = TFFileIOBase.Interfaces.TextData
