@@ -184,7 +184,7 @@ Partial Public Class frmAdminOptions
         _tempLoadObject = libLockdown.Globals.GlobalSettings.UserOptions.JailTrackerV2BookingRestrictionID(cmbJailTrackerV2BookingRestriction.Name)
         _tempLoadObject = libLockdown.Globals.GlobalSettings.UserOptions.JailTrackerV2HousingRestrictionID(cmbJailTrackerV2HousingRestriction.Name)
         _tempLoadObject = libLockdown.Globals.GlobalSettings.UserOptions.ResidentXMLExportSensitiveRestrictionID(cmbResidentExportRestrictionsSensitiveID.Name)
-        _tempLoadObject = libLockdown.Globals.GlobalSettings.UserOptions.DefaultOnsiteInvExportFormat(cmbOnsiteInvExportRestriction.Name)
+        _tempLoadObject = libLockdown.Globals.GlobalSettings.UserOptions.OnsiteInvExportRestrictionID(cmbOnsiteInvExportRestriction.Name)
     End Sub
 
 
