@@ -185,6 +185,7 @@ Partial Public Class frmAdminOptions
                         convertBank.ShowDialog()
                         Dim createdBank = convertBank.CreatedBankAccount
                         Dim oldBank = convertBank.OldBankAccount
+                        convertBank.Dispose()
                         If Not IsNothing(createdBank) Then
                             WaitForm.Message = "Bank Account Conversion in Progress"
                             WaitForm.Show()
@@ -341,11 +342,15 @@ Partial Public Class frmAdminOptions
         Dim strBuild As New StringBuilder
         strBuild.Append("stop """ & Replace(ServiceName, """", "") & """")
         start.Arguments = strBuild.ToString()
-        Process.Start(start)
+        Using stopProcess As Process = Process.Start(start)
+            If stopProcess IsNot Nothing Then stopProcess.WaitForExit()
+        End Using
 
         Dim UninstallComProcess As ProcessStartInfo = New ProcessStartInfo(System.IO.Path.Combine(System.Environment.GetEnvironmentVariable("WINDIR"), "Microsoft.Net\Framework\v4.0.30319\installutil.exe"))
         UninstallComProcess.Arguments = "/u " & PathToExe
-        Process.Start(UninstallComProcess).WaitForExit()
+        Using uninstallProcess As Process = Process.Start(UninstallComProcess)
+            uninstallProcess.WaitForExit()
+        End Using
     End Sub
 
 #End Region
