@@ -126,7 +126,9 @@ Partial Public Class frmAdminOptions
         Dim strPassword As String = GetPassword("Machine Is Server", "You must enter a password to change whether this machine is the server.")
         If strPassword.Trim.ToUpper = "AGATHAALLALONG" Then
         Else
+            RemoveHandler chkIsServer.CheckedChanged, AddressOf chkIsServer_CheckedChanged
             chkIsServer.Checked = Globals.GlobalSettings.StationConfig.IsServer
+            AddHandler chkIsServer.CheckedChanged, AddressOf chkIsServer_CheckedChanged
             MessageBox.Show("Incorrect password.")
         End If
     End Sub
@@ -136,7 +138,9 @@ Partial Public Class frmAdminOptions
 
         Dim strPassword As String = GetPassword("Enter Password", "You must eneter a password. This option should only be used for Graphon facilities and will make the C:\ drive unreachable in the file browser.")
         If Not strPassword.Trim.ToUpper = "GRAPHONONLY" Then
+            RemoveHandler chkUseSecureFileDialog.CheckedChanged, AddressOf chkUseSecureFileDialog_CheckedChanged
             chkUseSecureFileDialog.Checked = Not chkUseSecureFileDialog.Checked
+            AddHandler chkUseSecureFileDialog.CheckedChanged, AddressOf chkUseSecureFileDialog_CheckedChanged
         End If
     End Sub
 
@@ -145,7 +149,9 @@ Partial Public Class frmAdminOptions
             Dim strPassword As String = GetPassword("Enter Password", "You must enter a password to change bond voiding.")
             If strPassword.Trim.ToUpper = "SERPENT" Then
             Else
+                RemoveHandler chkEnableBondVoiding.CheckedChanged, AddressOf chkEnableBondVoiding_CheckedChanged
                 chkEnableBondVoiding.Checked = Not chkEnableBondVoiding.Checked
+                AddHandler chkEnableBondVoiding.CheckedChanged, AddressOf chkEnableBondVoiding_CheckedChanged
                 MessageBox.Show("Incorrect password.")
             End If
         End If
