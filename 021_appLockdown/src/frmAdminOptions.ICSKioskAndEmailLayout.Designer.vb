@@ -478,9 +478,9 @@ Partial Class frmAdminOptions
         Me.nmThreads.Name = "nmThreads"
         Me.nmThreads.Size = New System.Drawing.Size(40, 22)
         Me.nmThreads.TabIndex = 353
-        Me.nmThreads.Text = "80"
+        Me.nmThreads.Text = "1"
         Me.nmThreads.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
-        Me.nmThreads.Value = 80L
+        Me.nmThreads.Value = 1L
         '
         'UltraLabel101
         '
