@@ -9,8 +9,8 @@ Partial Public Class frmAdminOptions
     ''' <summary>
     ''' Copies every control on the screen into Globals.GlobalSettings, pushes the photo and
     ''' interface flags to the kiosk service, then closes the form. The two steps sit in separate
-    ''' Try blocks. An exception in the first stops the remaining assignments at that point, but the
-    ''' kiosk push and CloseForm still run, so the form closes even after a save error. Anything
+    ''' Try blocks. An exception in the first stops the remaining assignments at that point, shows the
+    ''' error and returns, so the kiosk push and CloseForm are skipped and the form stays open. Anything
     ''' assigned before the exception stays in the settings objects.
     ''' </summary>
     Private Sub cmdSave_Click(sender As Object, e As EventArgs) Handles cmdSave.Click
@@ -971,13 +971,14 @@ Partial Public Class frmAdminOptions
             ' earlier line skips it.
             UcBondingInterfaces1.SaveSettings()
         Catch ex As Exception
-            ' After this handler returns, execution continues to the kiosk push and CloseForm.
+            ' After this handler shows the error, the method returns without the kiosk push or CloseForm.
             GenericTryAgainError("SAVE ERROR", ex)
+            Return
         End Try
 
         ' Kept in its own Try so that a failure reaching the kiosk service is only logged and does
         ' not stop the form from closing. The values sent are whatever UserOptions holds at this
-        ' point. After a save that stopped partway, they can mix new and earlier settings.
+        ' point. This block is reached only after the save block completed.
         Try
             Dim dict As New Dictionary(Of String, String)
             ' The dictionary holds strings, so the Boolean flags are sent in their string form,
@@ -997,7 +998,7 @@ Partial Public Class frmAdminOptions
             modGeneral.EventLogEntry(Me.GetType, ex.ToString, EventLogType.Error)
         End Try
 
-        ' Runs whether or not either block threw.
+        ' Runs whether or not the kiosk push threw.
         CloseForm()
     End Sub
 End Class
