@@ -85,7 +85,7 @@ Partial Public Class frmAdminOptions
                 chkInactiveBackups.Checked = GlobalSettings.UserOptions.InactiveBackups(chkInactiveBackups.Name)
                 chkAutoOffsiteBackup.Checked = GlobalSettings.UserOptions.EnableOffsiteBackups(chkAutoOffsiteBackup.Name)
 
-                chkHideTimerExceptions.Checked = GlobalSettings.UserOptions.HideTimerExceptions(chkHideTimerExceptions.Checked)
+                chkHideTimerExceptions.Checked = GlobalSettings.UserOptions.HideTimerExceptions(chkHideTimerExceptions.Name)
 
                 txtPartnerCode.Text = GlobalSettings.UserOptions.PartnerCode(txtPartnerCode.Name)
 
