@@ -387,6 +387,8 @@ Partial Public Class frmAdminOptions
 
 		End Select
 
+		frmEditPriority.Dispose()
+
 	End Sub
 
 	Private Sub LoadPriorityEditTypes()
@@ -473,6 +475,7 @@ Partial Public Class frmAdminOptions
 				While Not myProcess.HasExited
 					Thread.Sleep(100)
 				End While
+				myProcess.Dispose()
 
 				Try
 
