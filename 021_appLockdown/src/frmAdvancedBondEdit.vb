@@ -41,6 +41,7 @@ Public Class frmAdvancedBondEdit
             If dList.Count = 0 Then
                 MessageBox.Show("Could not find detail record for bond")
                 Me.Close()
+                Exit Sub
             Else
                 _Detail = dList(0)
             End If
