@@ -31,7 +31,7 @@ Public Class frmBankAccountConvert
 
         Dim ba As New libLockdown.BankAccount
         ba.AccountName = txtAccountName.Text.Trim
-        ba.AccountNumber = CLng(txtAccountNumber.Text.Trim)
+        ba.AccountNumber = CLng(txtAccountNumber.Text.Replace(" ", ""))
         ba.Routing = txtRouting.Text.Trim
         ' The new account takes its interest and ACH settings from the account selected in the
         ' combo, not from user input.
@@ -63,9 +63,12 @@ Public Class frmBankAccountConvert
         ElseIf txtRouting.Text.Trim.Length < 1 Then
             FieldsValid = False
             MsgBox("Routing Number is required to create a new bank account.")
-        ElseIf Not System.Text.RegularExpressions.Regex.IsMatch(txtAccountNumber.Text, "^[0-9 ]+$") Then
+        ElseIf Not System.Text.RegularExpressions.Regex.IsMatch(txtAccountNumber.Text, "^[0-9 ]+$") OrElse Not Long.TryParse(txtAccountNumber.Text.Replace(" ", ""), New Long) Then
             FieldsValid = False
             MsgBox("The bank account number must be numeric.")
+        ElseIf _OldBankAccount Is Nothing Then
+            FieldsValid = False
+            MsgBox("A bank account must be selected to create a new bank account.")
         End If
 
     End Function
