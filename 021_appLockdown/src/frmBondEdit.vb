@@ -396,6 +396,11 @@ Public Class frmBondEdit
                     _BondDetail.ArrestNumber = txtArrestNumber.Text
                     _BondDetail.CauseNumber = txtCauseNumber.Text
 
+                    _BondDetail.Condition1 = chkCondition1.Checked
+                    _BondDetail.Condition2 = chkCondition2.Checked
+                    _BondDetail.Condition3 = chkCondition3.Checked
+                    _BondDetail.CustomCondition = txtCustomCondition.Text
+
                     _BondDetail.CourtDateTime = dtCourt
 
                     _BondDetail.Courtroom = txtCourtRoom.Text
