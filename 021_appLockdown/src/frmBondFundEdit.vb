@@ -186,7 +186,7 @@ Public Class frmBondFundEdit
             _Entity.IsActive = chkActive.Checked
             _Entity.DriversLicense = txtVendorNumber.Text    'Store the Vendor Number
             _Entity.IndividualBondSweepChecks = chkSweepIndividualChecks.Checked
-            _Entity.PrimaryBankAccountID = CInt(cmbBankAccount.SelectedItem.DataValue)
+            If cmbBankAccount.SelectedItem IsNot Nothing Then _Entity.PrimaryBankAccountID = CInt(cmbBankAccount.SelectedItem.DataValue)
 
             ' The entity is saved before the contact because a new entity gets its EntityID here,
             ' and that ID is copied onto the contact.
