@@ -93,7 +93,7 @@ Public Class frmBondRefund
 
         ' When the counts differ, not every disbursement has a funding deposit, so the resident's
         ' own pay-to name is offered too.
-        If _BondPayments.Count <> _BondPaymentFundingTransactions.Count Then
+        If _BondPayments.Count <> _BondPaymentFundingTransactions.Count OrElse AlreadyAddedPayees.Count = 0 Then
             AlreadyAddedPayees.Add(_BondingEntity.CheckPayTo)
         End If
         AlreadyAddedPayees.Sort()
