@@ -53,8 +53,9 @@ Public Class frmBondsmanPay
     End Sub
 
     Private Sub lblEditAgency_Click(sender As Object, e As EventArgs) Handles lblEditAgency.Click
-        Dim frm As New frmBondsmanEdit
-        frm.ShowDialog()
+        Using frm As New frmBondsmanEdit
+            frm.ShowDialog()
+        End Using
         ' Reload so bondsmen added or changed in the edit dialog appear.
         afCounty.ResetDropdown()
     End Sub
