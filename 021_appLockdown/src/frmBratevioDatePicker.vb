@@ -21,9 +21,9 @@ Public Class frmBratevioDatePicker
 
 
     Sub cmdSave_click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdSave.Click
-        ' Joins "MM/dd/yyyy" date text and "hh:mm tt" time text, e.g. "12/04/2006 02:30 PM",
-        ' parsed by CDate under current culture.
-        DateStart = CDate(Me.dtStartDate.Text & " " & Me.tmStartTime.Text)
+        ' Joins the picked date and the picked time of day, e.g. 12/04/2006 and 02:30 PM,
+        ' taken from the pickers' values so the current culture does not matter.
+        DateStart = Me.dtStartDate.Value.Date + Me.tmStartTime.Value.TimeOfDay
         Me.DialogResult = DialogResult.OK
 
     End Sub
