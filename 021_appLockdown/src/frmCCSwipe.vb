@@ -282,7 +282,7 @@ Public Class frmCCSwipe
                     If GiftCardFinancialEntities.Count > 0 Then
                         GiftCardFund = GiftCardFinancialEntities(0)
                     Else
-                        Throw New Exception("Missing Gift Card Fund!")
+                        modGeneral.EventLogEntry(Me.GetType, "Missing Gift Card Fund!" & vbNewLine & "Auth: " & _CCAuthorization & "  Trans: " & TransactionID, EventLogType.Error)
                     End If
                     sResID = TempCCName
                     Try
