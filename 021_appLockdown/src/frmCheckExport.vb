@@ -35,10 +35,10 @@ Public Class frmCheckExport
         Dim EndDate As DateTime = dtEnd.Value
         Dim EndTime As DateTime = tmEnd.Value
         ' The date comes from the calendar and the time from the masked edit. The date part of the
-        ' time control is ignored. The start gets 0 ms and the end 999 ms, so a start and end in
-        ' the same minute and second still count as a valid range.
+        ' time control is ignored. The start gets 0 ms and the end 59 s and 999 ms, so a start and
+        ' end in the same minute still count as a valid range.
         Dim NStart As New DateTime(StartDate.Year, StartDate.Month, StartDate.Day, StartTime.Hour, StartTime.Minute, StartTime.Second, 0)
-        Dim NEnd As New DateTime(EndDate.Year, EndDate.Month, EndDate.Day, EndTime.Hour, EndTime.Minute, EndTime.Second, 999)
+        Dim NEnd As New DateTime(EndDate.Year, EndDate.Month, EndDate.Day, EndTime.Hour, EndTime.Minute, 59, 999)
         ' Equal start and end return True, so a zero-length range is accepted.
         Return Date.Compare(NStart, NEnd) <= 0
     End Function
@@ -57,9 +57,9 @@ Public Class frmCheckExport
         Dim ToClose As Boolean = True  'positive pay close or leave open on completion of export
         ' This is built the same way as in CheckDate, so the range that is validated is the range
         ' that gets exported. For example, one day from 12:00 AM to 11:59 PM gives a start at
-        ' 00:00 with 0 ms and an end at 23:59 with 999 ms.
+        ' 00:00 with 0 ms and an end at 23:59:59 with 999 ms.
         Dim NStart As New DateTime(StartDate.Year, StartDate.Month, StartDate.Day, StartTime.Hour, StartTime.Minute, StartTime.Second, 0)
-        Dim NEnd As New DateTime(EndDate.Year, EndDate.Month, EndDate.Day, EndTime.Hour, EndTime.Minute, EndTime.Second, 999)
+        Dim NEnd As New DateTime(EndDate.Year, EndDate.Month, EndDate.Day, EndTime.Hour, EndTime.Minute, 59, 999)
 
         ' IsLocal comes from the settings here, not from the default above. It is true when the
         ' station allows shared folders or the user chose manual positive-pay export. When it is
@@ -346,6 +346,11 @@ Public Class frmCheckExport
                                 ExportFolder = "C:\Lockdown"
                                 IsLocal = True
                             End If
+                            If PayPayChecks.Count = 0 Then
+                                MessageBox.Show("There are no checks to export in this date range.", "Lockdown", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                                ToClose = False
+                                Exit Select
+                            End If
                             ' The file name drops the last character of the account number. For
                             ' example, account 123456789 gives "6098 H12345678.txt".
                             PPFAB.FileName = IO.Path.Combine(ExportFolder, "6098 H" & AccountNumber.Substring(0, AccountNumber.Length - 1) & ".txt")
@@ -369,6 +374,11 @@ Public Class frmCheckExport
                                 If Not IO.Directory.Exists("C:\Lockdown") Then IO.Directory.CreateDirectory("C:\Lockdown")
                                 ExportFolder = "C:\Lockdown"
                                 IsLocal = True
+                            End If
+                            If PayPayChecks.Count = 0 Then
+                                MessageBox.Show("There are no checks to export in this date range.", "Lockdown", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                                ToClose = False
+                                Exit Select
                             End If
                             ' The file name is the account number without its last character. For
                             ' example, 123456789 gives 12345678.txt.
@@ -395,6 +405,12 @@ Public Class frmCheckExport
                             If ExportFolder = "" Then
                                 If Not IO.Directory.Exists("C:\Lockdown") Then IO.Directory.CreateDirectory("C:\Lockdown")
                                 ExportFolder = "C:\Lockdown"
+                                IsLocal = True
+                            End If
+                            If PayPayChecks.Count = 0 Then
+                                MessageBox.Show("There are no checks to export in this date range.", "Lockdown", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                                ToClose = False
+                                Exit Select
                             End If
                             PPFEB.FileName = IO.Path.Combine(ExportFolder, AccountNumber.Substring(0, AccountNumber.Length - 1) & ".txt")
                             PPFEB.SharedDocumentFileName = IO.Path.Combine("[PositivePayExportFolder]", AccountNumber.Substring(0, AccountNumber.Length - 1) & ".txt")
@@ -453,8 +469,8 @@ Public Class frmCheckExport
                             End If
                     End Select
                 End If
-                ' ToClose is cleared only when PNC or CB DaltaVik finds no checks in the
-                ' range. Every other branch closes the form afterwards, including a failed generic
+                ' ToClose is cleared only when PNC, CB DaltaVik, Associated, National Exchange or
+                ' Enterprise finds no checks in the range. Every other branch closes the form afterwards, including a failed generic
                 ' export and the "No format specified" message.
                 If ToClose Then Me.Close()
             Catch ex As Exception
