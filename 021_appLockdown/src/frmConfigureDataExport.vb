@@ -20,6 +20,11 @@ Public Class frmConfigureDataExport
         Me.Close()
     End Sub
 
+    Private Function IsPositiveInteger(strValue As String) As Boolean
+        Dim intValue As Integer
+        Return Integer.TryParse(strValue, intValue) AndAlso intValue > 0
+    End Function
+
 
     ''' <summary>
     ''' Checks every enabled export and gathers all failures into one message, so staff see every
@@ -59,11 +64,11 @@ Public Class frmConfigureDataExport
                 End Try
             End If
 
-            If String.IsNullOrEmpty(txtDepositExportInterval.Text) OrElse Not IsNumeric(txtDepositExportInterval.Text) Then
+            If Not IsPositiveInteger(txtDepositExportInterval.Text) Then
                 strError &= "Deposit Export Interval Must be a Positive Number" & vbCrLf
             End If
 
-            If String.IsNullOrEmpty(txtMaximumNumberOfDeposits.Text) OrElse Not IsNumeric(txtMaximumNumberOfDeposits.Text) Then
+            If Not IsPositiveInteger(txtMaximumNumberOfDeposits.Text) Then
                 strError &= "Maximum Deposits Must be a Positive Number" & vbCrLf
             End If
 
@@ -95,11 +100,11 @@ Public Class frmConfigureDataExport
                         End Try
                     End If
 
-                    If String.IsNullOrEmpty(txtMessageExportInterval.Text) OrElse Not IsNumeric(txtMessageExportInterval.Text) Then
+                    If Not IsPositiveInteger(txtMessageExportInterval.Text) Then
                         strError &= "Messages Export Interval Must be a Positive Number" & vbCrLf
                     End If
 
-                    If String.IsNullOrEmpty(txtMaximumNumberofMessages.Text) OrElse Not IsNumeric(txtMaximumNumberofMessages.Text) Then
+                    If Not IsPositiveInteger(txtMaximumNumberofMessages.Text) Then
                         strError &= "Maximum Messages Must be a Positive Number" & vbCrLf
                     End If
 
@@ -109,15 +114,15 @@ Public Class frmConfigureDataExport
 
             GlobalSettings.UserOptions.LockdownTransferMessageDownloadEnabled(chkEnableMessagesExport.Name) = chkEnableMessagesExport.Checked
             GlobalSettings.UserOptions.LockdownTransferMessagesAsymmetricKey(txtMessagesPublicKey.Name) = txtMessagesPublicKey.Text
-            GlobalSettings.UserOptions.LockdownTransferMessagesDownloadInterval(txtMessageExportInterval.Name) = CInt(txtMessageExportInterval.Text)
+            If IsNumeric(txtMessageExportInterval.Text) Then GlobalSettings.UserOptions.LockdownTransferMessagesDownloadInterval(txtMessageExportInterval.Name) = CInt(txtMessageExportInterval.Text)
             GlobalSettings.UserOptions.LockdownTransferMessagesPath(txtMessagesExportLocation.Name) = txtMessagesExportLocation.Text
-            GlobalSettings.UserOptions.LockdownTransferMessagesLimit(txtMaximumNumberofMessages.Name) = CInt(txtMaximumNumberofMessages.Text)
+            If IsNumeric(txtMaximumNumberofMessages.Text) Then GlobalSettings.UserOptions.LockdownTransferMessagesLimit(txtMaximumNumberofMessages.Name) = CInt(txtMaximumNumberofMessages.Text)
 
             GlobalSettings.UserOptions.LockdownTransferDepositInfoAsymmetricKey(txtDepositsPublicKey.Name) = txtDepositsPublicKey.Text
             GlobalSettings.UserOptions.LockdownTransferDepositInfoEnabled(chkEnableDepositsExport.Name) = chkEnableDepositsExport.Checked
-            GlobalSettings.UserOptions.LockdownTransferDepositInfoTransactionLimit(txtMaximumNumberOfDeposits.Name) = CInt(txtMaximumNumberOfDeposits.Text)
+            If IsNumeric(txtMaximumNumberOfDeposits.Text) Then GlobalSettings.UserOptions.LockdownTransferDepositInfoTransactionLimit(txtMaximumNumberOfDeposits.Name) = CInt(txtMaximumNumberOfDeposits.Text)
             GlobalSettings.UserOptions.LockdownTransferDepositInfoPath(txtDepositsExportLocation.Name) = txtDepositsExportLocation.Text
-            GlobalSettings.UserOptions.LockdownTransferDepositInfoDownloadInterval(txtDepositExportInterval.Name) = CInt(txtDepositExportInterval.Text)
+            If IsNumeric(txtDepositExportInterval.Text) Then GlobalSettings.UserOptions.LockdownTransferDepositInfoDownloadInterval(txtDepositExportInterval.Name) = CInt(txtDepositExportInterval.Text)
 
             MsgBox("Saved.")
             Close()
