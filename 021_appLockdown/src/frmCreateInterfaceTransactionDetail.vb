@@ -41,6 +41,7 @@ Public Class frmCreateInterfaceTransactionDetail
         Item = New ValueListItem
         Item.DisplayText = " "
         Item.DataValue = 0
+        cmbType.Items.Add(Item)
 
         'Load Interface Codes Used For Creating
         Item = New ValueListItem
