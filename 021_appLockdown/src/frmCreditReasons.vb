@@ -184,7 +184,7 @@ Public Class frmCreditReasons
                 t = it.CodeDescription
             End If
 
-            If _mnuShowInactive.Checked And _mnuShowInactive.Checked Then
+            If _mnuShowActive.Checked And _mnuShowInactive.Checked Then
                 If CBool(it.IsActive) Then
                     vli.DisplayText = t & " " & "(Active)"
                 Else
