@@ -28,7 +28,7 @@ Public Class frmCustomResidentImport
     Private Sub cmdMap_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdMap.Click
         ' An already-mapped property is skipped, so Fields has no duplicates and matches
         ' lbFileFields entry for entry, in click order.
-        If Fields.Contains(lbResidentFields.SelectedItem) = False Then
+        If lbResidentFields.SelectedItem IsNot Nothing AndAlso Fields.Contains(lbResidentFields.SelectedItem) = False Then
             Fields.Add(lbResidentFields.SelectedItem)
             lbFileFields.Items.Add(lbResidentFields.SelectedItem.Name)
 
