@@ -59,6 +59,7 @@ Public Class frmDebitCardSwipe
                 GetEncryptedTrackData(txtSwipe.Text, _EncryptedTrack1, _EncryptedTrack2, _KSN)
                 e.Handled = True
             End If
+            DialogResult = System.Windows.Forms.DialogResult.OK
             Close()
         End If
         ' The line feed is swallowed so it never lands in the swipe text.
