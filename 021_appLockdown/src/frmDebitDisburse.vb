@@ -71,7 +71,7 @@ Public Class frmDebitDisburse
     Private ucDebitCardRelease1 As New frmDebitSwipe
     ''' <summary>
     ''' True until the recipient has been confirmed once, and set back to True when the user answers
-    ''' No.
+    ''' No or cancels the card swipe.
     ''' </summary>
     Private _ConfirmDisburseInfo As Boolean = True
     Private _BankAccount As BankAccount
@@ -99,6 +99,12 @@ Public Class frmDebitDisburse
 
     Public Sub frmDebitDisburse_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         LoadBankAccounts()
+        If _BankAccount Is Nothing Then
+            MessageBox.Show("The cash drawer's bank account could not be found among the active drawer accounts.", "Bank Account Not Found")
+            DialogResult = Windows.Forms.DialogResult.Cancel
+            Me.Close()
+            Exit Sub
+        End If
         ' With the site address option on, or with a pre-booking, the recipient combo is hidden
         ' and the SSN row moves up 30 pixels into its place.
         If Not GlobalSettings.UserOptions.UseSiteAddressOnDebitReleases And _DisbursePreBooking Is Nothing Then
@@ -348,7 +354,7 @@ Public Class frmDebitDisburse
                                         MsgBox("Canceling debit disburse, information is still needed.", MsgBoxStyle.Exclamation, "Error")
                                         ' Exit Sub still passes through the Finally below. No card
                                         ' has been loaded at this point, so sOutput is empty and
-                                        ' only the close with OK happens.
+                                        ' only the close with Cancel happens.
                                         Exit Sub
                                     End If
                                 End If
@@ -452,7 +458,7 @@ Public Class frmDebitDisburse
 
                             ' Finally runs after every load attempt, including one that fails part
                             ' way and the Exit Sub above. sOutput then lists only the cards that
-                            ' did load, and the form always closes with OK.
+                            ' did load, and the form closes with OK only when a card loaded.
                             If sOutput.Trim.Length > 0 Then
                                 Dim sAlertMSG As String = "Please hand the recipient the following cards, which released successfully: " & sOutput
                                 DisplayMessage("Disbursement Success", sAlertMSG, sAlertMSG, frmErrorBox.ErrorMsgType.InformationMsg)
@@ -470,7 +476,11 @@ Public Class frmDebitDisburse
                                 End If
 
                             End If
-                            DialogResult = Windows.Forms.DialogResult.OK
+                            If sOutput.Trim.Length > 0 Then
+                                DialogResult = Windows.Forms.DialogResult.OK
+                            Else
+                                DialogResult = Windows.Forms.DialogResult.Cancel
+                            End If
                             Me.Close()
                         End Try
                     Else
@@ -484,6 +494,7 @@ Public Class frmDebitDisburse
                             ' A new swipe form drops every card already swiped. The contact reload
                             ' clears the chosen recipient, so both must be done again.
                             ResetCardSwipe()
+                            _ConfirmDisburseInfo = True
                             Exit Sub
                         End If
 
