@@ -140,6 +140,7 @@ Public Class frmDebitStoreSwipe
                 ' swipe can be submitted with Enter.
                 lblMessage.Text = "Card storage failed.  Please swipe again."
                 lblMessage.Visible = True
+                txtSwipe.Clear()
                 txtSwipe.Focus()
             End If
 
