@@ -151,7 +151,13 @@ Public Class frmEmployerEdit
             novoCustomer.Comment = txtComment.Text
             ' Percent back to fraction, e.g. 15 becomes 0.15; an empty box leaves the stored rate
             ' unchanged.
-            If Me.txtMaxFee.Text.Length > 0 Then od.CommissionRatePercent = Me.txtMaxFee.Text / 100
+            If Me.txtMaxFee.Text.Length > 0 Then
+                If Not IsNumeric(Me.txtMaxFee.Text) Then
+                    MsgBox(Me.txtMaxFee.Text & " is not a valid number.", , "Invalid Number")
+                    Exit Sub
+                End If
+                od.CommissionRatePercent = Me.txtMaxFee.Text / 100
+            End If
 
             ' Toggling only flips the passed-in object, so the label's visibility is what carries
             ' the status onto the reloaded copy.
@@ -274,6 +280,12 @@ Public Class frmEmployerEdit
             Me.cmbIntervalWorkedType.SelectedIndex = 3
         Else
             Me.cmbIntervalWorkedType.SelectedIndex = 1
+        End If
+
+        If Not _Detail Is Nothing Then
+            For cnt = 0 To valuesArray.Length - 1
+                If CInt(valuesArray(cnt)) = CInt(_Detail.DeductionRuleIntervalType) Then Me.cmbIntervalWorkedType.SelectedIndex = cnt
+            Next
         End If
 
         'allow them to view the saved value, but prevent changing it.
