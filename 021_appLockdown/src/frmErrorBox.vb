@@ -136,6 +136,7 @@ Public Class frmErrorBox
                     myBrush = New LinearGradientBrush(myGradientRect, Color.White, Color.LightSteelBlue, 45)
             End Select
             e.Graphics.FillRectangle(myBrush, myGradientRect)
+            myBrush.Dispose()
         Catch ex As Exception
 
         End Try
