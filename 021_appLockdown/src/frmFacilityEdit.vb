@@ -222,6 +222,9 @@ Public Class frmFacilityEdit
     End Sub
 
     Private Sub cmbFacilities_SelectionChanged(sender As System.Object, e As System.EventArgs) Handles cmbFacilities.SelectionChanged
+        If cmbFacilities.SelectedItem Is Nothing Then
+            Exit Sub
+        End If
         _Facility = DirectCast(cmbFacilities.SelectedItem.DataValue, Facility)
         UpdateDisplay()
 
