@@ -30,7 +30,8 @@ Public Class frmFundContacts
     End Property
 
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
-        ' cmdOK has no DialogResult, so a modal caller gets Cancel here too.
+        ' cmdOK has no DialogResult, so it is set here for a modal caller.
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Close()
     End Sub
 End Class
