@@ -327,6 +327,14 @@ Partial Public Class frmFundEdit
                     ChkCollectTax.Enabled = False
                     txtTaxRate.Enabled = False
                     chkTaxInPrice.Enabled = False
+                Else
+                    nmCollectPercent.Enabled = True
+                    nmCollectPercentInitial.Enabled = True
+                    nmCollectPriority.Enabled = True
+                    chkCashOnlySales.Enabled = True
+                    ChkCollectTax.Enabled = True
+                    txtTaxRate.Enabled = ChkCollectTax.Checked
+                    chkTaxInPrice.Enabled = ChkCollectTax.Checked
                 End If
 
                 'Show the write off debt checkbox
