@@ -275,6 +275,7 @@ Partial Public Class frmFundEdit
     ''' A new contacts form is made on each click and edits this same fund object.
     ''' </summary>
     Private Sub cmdContacts_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdContacts.Click
+        If Me._frmContacts IsNot Nothing Then Me._frmContacts.Dispose()
         Me._frmContacts = New frmFundContacts
         Me._frmContacts.Entity = Me._Fund
         Me._frmContacts.ShowDialog()
