@@ -140,12 +140,14 @@ Public Class frmHelpDisplay
 
     Private Sub DisplayHelp(ByVal Filename As String)
         Try
-            Dim mstream As IO.FileStream = New IO.FileStream(Filename, IO.FileMode.Open, IO.FileAccess.Read)
-            Dim reader As IO.StreamReader = New IO.StreamReader(mstream)
-            Dim str As String = reader.ReadToEnd
-            ' Assigning Rtf replaces the whole content and throws if the text is not RTF, so
-            ' plain-text files also end up as not found.
-            Me.rtxtHelp.Rtf = str
+            Using mstream As IO.FileStream = New IO.FileStream(Filename, IO.FileMode.Open, IO.FileAccess.Read)
+                Using reader As IO.StreamReader = New IO.StreamReader(mstream)
+                    Dim str As String = reader.ReadToEnd
+                    ' Assigning Rtf replaces the whole content and throws if the text is not RTF, so
+                    ' plain-text files also end up as not found.
+                    Me.rtxtHelp.Rtf = str
+                End Using
+            End Using
         Catch
             ' Any failure lands here and replaces whatever the box showed before. This covers a
             ' missing Help folder or file, an unreadable file, or content that is not valid RTF.
