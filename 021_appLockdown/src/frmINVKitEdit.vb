@@ -99,10 +99,9 @@ Public Class frmINVKitEdit
         If cmbProduct.SelectedIndex < 0 Then
             MsgBox("Select a product first.", MsgBoxStyle.Exclamation)
             Return
-        Else
-            _KitProduct.PartProductID = CInt(cmbProduct.SelectedItem.DataValue)
         End If
         If IsInteger(txtQty.Text.Trim) AndAlso CDbl(txtQty.Text.Trim) >= 0 Then
+            _KitProduct.PartProductID = CInt(cmbProduct.SelectedItem.DataValue)
             ' A zero quantity removes the component instead of storing it.
             If CDbl(txtQty.Text.Trim) = 0 Then
                 _KitProduct.Delete()
