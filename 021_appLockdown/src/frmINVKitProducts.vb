@@ -135,6 +135,7 @@ Public Class frmINVKitProducts
         ' ShowDialog blocks, so the reload below runs only after the editor closes, whatever its
         ' result.
         f.ShowDialog()
+        f.Dispose()
         LoadKitProducts()
         BindProductGrid()
     End Sub
@@ -148,6 +149,7 @@ Public Class frmINVKitProducts
             Dim xPart As KitProducts = KitProducts.Find(libLockdown.KitProductsList.FindEnum.ByPartProductID, gridProducts.Selected.Rows(0).Cells("ProductID").Text)
             Dim f As frmINVKitEdit = New frmINVKitEdit(xPart, KitProducts, frmINVKitEdit.KitEditMode.EditEntry)
             f.ShowDialog()
+            f.Dispose()
             LoadKitProducts()
             BindProductGrid()
             ' Cleared after rebinding so a later Delete does not act on a leftover selection.
