@@ -35,8 +35,9 @@ Partial Public Class frmINVPriceListEdit
                 Dim lProductPrice As ProductPrice = ProductPrices.Find(ProductPriceList.FindEnum.ByProductID, e.Cell.Row.Cells.Item("ProductID").Value)
 
                 ' Any failure in a branch, such as a bad cell value, a missing product or a cast
-                ' error, ends here. The change list is then not written back for a product that
-                ' had no entry yet.
+                ' error, ends here. The changes recorded before it are still written back.
+                Dim lAutoMarkOnEntry As Boolean = _AutoMarkInProgress
+
                 Try
 
                     Select Case e.Cell.Column.Key
@@ -770,9 +771,9 @@ Partial Public Class frmINVPriceListEdit
 
                             UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.WebMarkupPercent)
 
-                            If lProductPrice.IsAutoPrice Then
-                                ' This sets the flag without first checking it, unlike the price
-                                ' branches. The WebPrice cell written below therefore stores its
+                            If lProductPrice.IsAutoPrice AndAlso _AutoMarkInProgress = False Then
+                                ' This checks the flag first, like the price branches, then sets
+                                ' it. The WebPrice cell written below therefore stores its
                                 ' value and records its change, but does not turn around and
                                 ' recompute WebMarkupPercent from the rounded price.
                                 _AutoMarkInProgress = True
@@ -832,10 +833,10 @@ Partial Public Class frmINVPriceListEdit
 
                             UpdatePricelistChanges(lAllChanges, PricelistChange.Properties.VendMarkupPercent)
 
-                            If lProductPrice.IsAutoPrice Then
-                                ' Same pattern as the web markup branch: the flag is forced on so
-                                ' that writing VendPrice does not recompute VendMarkupPercent from
-                                ' it.
+                            If lProductPrice.IsAutoPrice AndAlso _AutoMarkInProgress = False Then
+                                ' Same pattern as the web markup branch: the flag is checked, then
+                                ' set so that writing VendPrice does not recompute VendMarkupPercent
+                                ' from it.
                                 _AutoMarkInProgress = True
 
                                 If cmbMarkupMethod.SelectedIndex >= 0 Then
@@ -869,8 +870,14 @@ Partial Public Class frmINVPriceListEdit
                     End If
 
                 Catch ex As System.Exception
-                    ' Errors are reported to the user only by a beep. Nothing is logged or shown.
+                    ' Errors are reported to the user by a beep and logged.
                     Beep()
+                    EventLogEntry(Me.GetType, "Error updating a price list cell.", EventLogType.Error, ex)
+
+                    If lAllChanges.Count > 0 Then PricelistChanges.Item(e.Cell.Row.Cells.Item("ProductID").Value) = lAllChanges
+
+                Finally
+                    _AutoMarkInProgress = lAutoMarkOnEntry
 
                 End Try
 
