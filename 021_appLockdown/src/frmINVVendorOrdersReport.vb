@@ -66,15 +66,15 @@ Public Class frmINVVendorOrdersReport
 
                 Case QuickDates.LastMonth
                     If Today.Month = 1 Then
-                        dStart = CDate("12/01/" & Today.Year - 1)
+                        dStart = New Date(Today.Year - 1, 12, 1)
                     Else
 
-                        dStart = CDate(Today.Month - 1 & "/01/" & Today.Year)
+                        dStart = New Date(Today.Year, Today.Month - 1, 1)
                     End If
 
                     ' The day before the 1st of this month is the last day of last month, whatever
                     ' its length.
-                    dEnd = CDate(Today.Month & "/01/" & Today.Year).Subtract(New TimeSpan(1, 0, 0, 0))
+                    dEnd = New Date(Today.Year, Today.Month, 1).Subtract(New TimeSpan(1, 0, 0, 0))
 
                 Case QuickDates.YearToDate
                     dStart = Today.Subtract(New TimeSpan(Today.DayOfYear - 1, 0, 0, 0))
