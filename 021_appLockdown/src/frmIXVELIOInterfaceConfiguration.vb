@@ -130,6 +130,13 @@ Public Class frmIXVELIOInterfaceConfiguration
     ''' </summary>
     Public Sub cmdSave_Click(sender As Object, e As EventArgs) Handles cmdSave.Click
 
+        If Not (IsDate(tmIXVELIOCreditsExportTime.Text) AndAlso IsDate(tmKSDOCJUVCreditsExportTime.Text) AndAlso
+                IsDate(tmIXVELIOOrdersExportTime.Text) AndAlso IsDate(tmKSDOCJUVOrdersExportTime.Text) AndAlso
+                IsDate(tmIXVELIOGrossSalesExportTime.Text) AndAlso IsDate(tmKSDOCJUVGrossSalesExportTime.Text)) Then
+            MsgBox("Please enter a complete time for each export.", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+
         GlobalSettings.UserOptions.IXVELIOBalanceImportEnabled = chkIXVELIOBalanceImportEnabled.Checked
         GlobalSettings.UserOptions.IXVELIOBalanceImportFolder = txtIXVELIOBalanceImportFolder.Text
 
@@ -139,8 +146,8 @@ Public Class frmIXVELIOInterfaceConfiguration
         GlobalSettings.UserOptions.IXVELIOPropertyImportFolder = txtIXVELIOPropertyImportFolder.Text
         GlobalSettings.UserOptions.IXVELIOPropertyImportEnabled = chkIXVELIOPropertyImportEnabled.Checked
 
-        ' The masked text is parsed back into a Date, and only the time of day is used. A text
-        ' that does not parse throws here, and the assignments after this line are not made.
+        ' The masked text is parsed back into a Date, and only the time of day is used. Each text
+        ' was checked at the top of this method, so nothing is saved unless all of them parse.
         GlobalSettings.UserOptions.IXVELIOCreditExportTime = CType(tmIXVELIOCreditsExportTime.Text, Date)
         GlobalSettings.UserOptions.KSDOCJUVCreditExportTime = CType(tmKSDOCJUVCreditsExportTime.Text, Date)
 
