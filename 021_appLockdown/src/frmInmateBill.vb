@@ -241,7 +241,7 @@ Public Class frmInmateBill
                             ' The bill and the property updates below are joined in one database
                             ' transaction, so they commit or roll back together.
                             GlobalSettings.Database.JoinTransaction()
-                            Dim frmPhoneCard As New frmPhoneCardSelection
+                            Using frmPhoneCard As New frmPhoneCardSelection
                             frmPhoneCard._Resident = Me.PrimaryEntity
                             frmPhoneCard._Value = Me.UcBill1.Amount
                             frmPhoneCard._Comment = Me.UcBill1.Comment
@@ -256,11 +256,15 @@ Public Class frmInmateBill
                                 Else
                                     TransactionID = Me.PrimaryEntity.BillInternal(Nothing, Me.UcBill1.PayEntity, Me.UcBill1.Amount, Me.UcBill1.Comment, BillTypeID, ident, 0, Date.Now, Date.Now, "", 0, 0, 0, True, 0, True, True, Nothing, 0, Me.UcBill1.TagID)
                                 End If
+                            Else
+                                GlobalSettings.Database.RollbackTransaction()
+                                Return False
                             End If
 
                             For Each rp As ResidentProperty In frmPhoneCard._TempPropertyList
                                 rp.UpdateProperty(False, TransactionID)
                             Next
+                            End Using
 
                             GlobalSettings.Database.CommitTransaction()
 
@@ -304,6 +308,8 @@ Public Class frmInmateBill
                     End If
                     Return False
                 End Try
+            Else
+                Return False
             End If
 
             ' The gift card detail entry runs after billing so it can be tied to TransactionID.
@@ -319,6 +325,8 @@ Public Class frmInmateBill
 
 
         Catch ex As Exception
+            MsgBoxLog("Error Saving Transaction", ErrorMsgType.ErrorMsg, _
+                        "Try this again in a few minutes.  If the problem persists, contact technical support.", ex.Message)
             Return False
         End Try
 
