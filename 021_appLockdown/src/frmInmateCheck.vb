@@ -70,7 +70,8 @@ Partial Public Class frmInmateCheck
                 UcInmateFindDropdown1.timSelectEvent.Enabled = False
             End If
         Catch ex As Exception
-
+            UcCheck1.SkipValidation = False
+            MsgBoxLog("Error Loading Resident", ErrorMsgType.ErrorMsg, "Try selecting the resident again.  If the problem persists, contact technical support.", ex.Message)
         End Try
     End Sub
 
@@ -132,6 +133,8 @@ Partial Public Class frmInmateCheck
             ' Nothing is written unless validation passes here.
             If ValidForm() = False Then Return False
 
+            ' Set once the check is written, so a later printing error does not report it unsaved.
+            Dim bWritten As Boolean = False
             Try
                 Dim o As Long
                 Dim trnComment As String = UcCheck1.Comment
@@ -201,6 +204,7 @@ Partial Public Class frmInmateCheck
                                 End If
                             Next
                             GlobalSettings.Database.CommitTransaction()
+                            bWritten = True
                         Catch ex As Exception
                             GlobalSettings.Database.RollbackTransaction()
                             Throw
@@ -210,6 +214,7 @@ Partial Public Class frmInmateCheck
                     End If
                 Else
                     o = PrimaryEntity.CheckDisbursement(GlobalSettings.Database, Nothing, UcCheck1.PayTo, UcCheck1.CheckNumber, UcCheck1.Amount, trnComment, True, UcCheck1.IgnoreDebt, Date.Now, Date.Now, "", 0, 0, _BankAccount.BankAccountID, False, AddressOverride, UcCheck1.Address1 & " " & UcCheck1.Address2, UcCheck1.City, UcCheck1.State, UcCheck1.ZipCode, ContactID, UcCheck1.txtSSN.Text, UcCheck1.txtStateID.Text, UcCheck1.cmbContacts.Text, UcCheck1.DamagedCheckMode)
+                    bWritten = True
                 End If
                 If SavingsTransferCancel = False Then
                     If UcCheck1.PrintCheck = True Then PrintCheck(ViewPrintEnum.Print, o, GlobalSettings.UserOptions.PrintDuplicateCheck, UcCheck1.chkPrintAddress.Checked, UcCheck1.chkPrintAccountInfo.Checked)
@@ -247,12 +252,14 @@ Partial Public Class frmInmateCheck
                 Else
                     MsgBoxLog("Error Saving Transaction", ErrorMsgType.ErrorMsg, "Try this again in a few minutes.  If the problem persists, contact technical support.", ex.Message)
                 End If
+                If Not bWritten Then Return False
             End Try
 
-            ' Runs after a successful save, a cancelled transfer and a handled save error alike.
+            ' Runs after a successful save (also one whose printing failed) and a cancelled
+            ' transfer alike.
             ResetForm()
         Catch
-            ' Only errors outside the inner handler return False.
+            ' Errors outside the inner handler also return False.
             Return False
 
         End Try
