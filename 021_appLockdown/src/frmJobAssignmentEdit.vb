@@ -414,6 +414,8 @@ Public Class frmJobAssignmentEdit
             'Show as modal.  Method will pause here until it closes.
             Dim result As Windows.Forms.DialogResult
             result = _frmPromote.ShowDialog()
+            RemoveHandler _frmPromote.PromoteDemote, AddressOf PromotionHandler
+            _frmPromote.Dispose()
 
             ' This form closes only when the promote form returns OK.
             If result = Windows.Forms.DialogResult.OK Then
