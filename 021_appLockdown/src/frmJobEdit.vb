@@ -175,13 +175,13 @@ Public Class frmJobEdit
                     ' Deletion is soft. The grade is marked inactive, hidden by InitializeRow, and
                     ' still written on Save.
                     thisPP = _PayGrades.Find(row.Cells("PayGradeID").Value)
-                    gridPayGrades.Selected.Rows.Clear()
 
                     If thisPP IsNot Nothing Then
                         thisPP.IsActive = False
                     End If
 
                 Next
+                gridPayGrades.Selected.Rows.Clear()
                 DisplayPaygrades()
             Else
                 MsgBox("This paygrade is currently assigned to a resident and cannot be deleted.")
