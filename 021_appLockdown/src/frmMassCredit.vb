@@ -74,7 +74,7 @@ Public Class frmMassCredit
 
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
 
-        If _HaveCreditReasons AndAlso cmbReason.SelectedItem.DataValue = 0 Then
+        If _HaveCreditReasons AndAlso (cmbReason.SelectedItem Is Nothing OrElse cmbReason.SelectedItem.DataValue = 0) Then
             MsgBox("You must select a a reason to continue", MsgBoxStyle.Exclamation)
             Return
         End If
@@ -203,9 +203,11 @@ Public Class frmMassCredit
                     Dim objItem As Infragistics.Win.ValueListItem
                     For Each objItem In cmbInvoices.Items
                         If objItem.DataValue = iInvoice Then
-                            ' The flag is set, so cmbInvoice_SelectionChanged does nothing for
-                            ' this assignment and the reason list is not reloaded here.
+                            ' The flag is cleared for this assignment, so cmbInvoice_SelectionChanged
+                            ' reloads the reason list for this invoice.
+                            _SelectionUpdating = False
                             cmbInvoices.SelectedItem = objItem
+                            _SelectionUpdating = True
                             bFoundProduct = True
                             Exit For
                         End If
@@ -227,7 +229,7 @@ Public Class frmMassCredit
 
             _SelectionUpdating = True
             Try
-                If nmInvoice.Text.Trim <> "" Then
+                If nmProduct.Text.Trim <> "" Then
                     Dim bFoundProduct As Boolean = False
                     Dim objItem As Infragistics.Win.ValueListItem
                     For Each objItem In cmbProducts.Items
@@ -258,9 +260,8 @@ Public Class frmMassCredit
     Private Sub nmProduct_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles nmProduct.KeyPress
 
         If e.KeyChar = vbCr Then
-            ' Enter here calls Post directly, without the Yes/No prompt and without the
-            ' blank-reason check in cmdOK_Click.
-            If Post() Then Close()
+            ' Enter here goes through cmdOK_Click, with its reason check and Yes/No prompt.
+            cmdOK_Click(cmdOK, EventArgs.Empty)
         End If
 
     End Sub
