@@ -53,8 +53,8 @@ Public Class frmMassStock
             Dim Entity As FinancialEntity
             Dim CustList As New CustomerDetailList
             Dim Cust As CustomerDetail
-            ' Entity IDs whose vending machines were already exported in this run, kept across all
-            ' price lists so the machine pass can skip them. Vendor-product exports are not
+            ' Entity IDs whose vending machines were already exported for the current price list,
+            ' so the machine pass can skip them. Vendor-product exports are not
             ' recorded here.
             Dim ExportedList As New List(Of Integer)
 
@@ -67,6 +67,7 @@ Public Class frmMassStock
                 ' be made in both.
                 PriceList.OutOfStock = False
                 PriceList.DBUpdate(Nothing)
+                ExportedList.Clear()
 
                 'Export Defaults to all customers on this pricelist
                 CustList.DBFind(CustomerDetailList.DBFindEnum.ByPriceListID, PriceList.PriceListID)
@@ -97,8 +98,8 @@ Public Class frmMassStock
                 VendMachineList.DBFind(True, VendingMachineList.DBFindEnum.ActiveByPricelistID, PriceList.PriceListID)
 
                 For Each Machine In VendMachineList
-                    ' Skips customers already in ExportedList, including those added while an
-                    ' earlier price list was handled.
+                    ' Skips customers already in ExportedList, added while this price list
+                    ' was handled.
                     If (From id As Integer In ExportedList
                         Where id = Machine.CustomerID).Count = 0 Then
 
@@ -138,6 +139,7 @@ Public Class frmMassStock
                 ' made in both.
                 PriceList.OutOfStock = True
                 PriceList.DBUpdate(Nothing)
+                ExportedList.Clear()
 
                 'Export Defaults to all customers on this pricelist
                 CustList.DBFind(CustomerDetailList.DBFindEnum.ByPriceListID, PriceList.PriceListID)
