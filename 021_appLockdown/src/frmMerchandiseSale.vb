@@ -121,6 +121,7 @@ Public Class frmMerchandiseSale
         ' selected account becomes the buyer.
         If GlobalSettings.UserOptions.DisableTransactionsOnClosedResidents AndAlso Entity.IsActive = False AndAlso Entity.EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then
             MsgBox("The resident " & Entity.DisplayNameID & " is currently inactive.  You must reopen them to continue.")
+            SaleEntity = Nothing
             afSaleEntity.Clear()
             afSaleEntity.Focus()
 
