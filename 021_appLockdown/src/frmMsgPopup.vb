@@ -62,11 +62,6 @@ Public Class frmMsgPopup
          ' 119; an odd height leaves the last row unpainted.
          Dim rectangleFooter As New Rectangle(0, CType(Me.ClientRectangle.Height \ 2, Int32), Me.ClientRectangle.Width, CType(Me.ClientRectangle.Height \ 2, Int32))
 
-         ' Draw a red border
-         Dim borderPen As New Pen(Color.Red)
-         borderPen.Width = 2
-         e.Graphics.DrawRectangle(borderPen, rectangleTitle)
-
          ' Create brush for title
          Dim brushTitle As Drawing2D.LinearGradientBrush
          ' Create brush for bottom
@@ -104,6 +99,12 @@ Public Class frmMsgPopup
          brushTitle.Dispose()
          brushFooter.Dispose()
 
+         ' Draw a red border
+         Dim borderPen As New Pen(Color.Red)
+         borderPen.Width = 2
+         e.Graphics.DrawRectangle(borderPen, New Rectangle(1, 1, Me.ClientRectangle.Width - 2, Me.ClientRectangle.Height - 2))
+         borderPen.Dispose()
+
          ' Create font
          Dim fontMsg As New Font("Arial", 12)
 
@@ -123,6 +124,7 @@ Public Class frmMsgPopup
                e.Graphics.DrawString(_sMessage, fontMsg, Brushes.White, rectText, _
                       StringFormat.GenericDefault)
          End Select
+         fontMsg.Dispose()
 
 
       Catch ex As Exception
@@ -185,8 +187,8 @@ Public Class frmMsgPopup
       Try
          ' Places the popup at the bottom-right of the primary screen's working area, which
          ' excludes the taskbar.
-         Me.Location = New Drawing.Point(Screen.PrimaryScreen.WorkingArea.Width - Me.Width, _
-                                         Screen.PrimaryScreen.WorkingArea.Height - Me.Height)
+         Me.Location = New Drawing.Point(Screen.PrimaryScreen.WorkingArea.Right - Me.Width, _
+                                         Screen.PrimaryScreen.WorkingArea.Bottom - Me.Height)
 
       Catch ex As Exception
 
