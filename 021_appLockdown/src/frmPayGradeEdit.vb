@@ -185,16 +185,20 @@ Public Class frmPayGradeEdit
 
 
     Public Sub txtPayLevel_Changed(sender As Object, e As EventArgs) Handles txtPayLevel.Leave
+        Dim PayGradesFiltered As New JobPayGradesList
+        _JobPayGradeList.CopyInto(PayGradesFiltered.BaseDataset)
+        PayGradesFiltered.ActivateFilter("", "GradeLevel ASC")
+
         ' The level must be numeric and below 1000. Any active grade of this job with the same
         ' level, other than the one being edited, counts as a duplicate.
         If IsNumeric(txtPayLevel.Text) AndAlso CInt(txtPayLevel.Text) < 1000 Then
             Dim dupe As JobPayGrade = _JobPayGradeList.Find(txtPayLevel.Text, _JobID)
             If Not dupe Is Nothing AndAlso dupe.PayGradeID <> _JobPayGradeID AndAlso dupe.IsActive Then
                 If _JobPayGradeList.Count > 0 Then
-                    ' The replacement level is the last list item's level plus one for a new
+                    ' The replacement level is the highest level plus one for a new
                     ' grade, the saved level for an edited grade, and 0 otherwise.
-                    If IsNumeric(_JobPayGradeList.Item(_JobPayGradeList.Count - 1).GradeLevel) AndAlso _JobPayGradeID = 0 Then
-                        txtPayLevel.Text = (_JobPayGradeList.Item(_JobPayGradeList.Count - 1).GradeLevel + 1).ToString
+                    If IsNumeric(PayGradesFiltered.Item(PayGradesFiltered.Count - 1).GradeLevel) AndAlso _JobPayGradeID = 0 Then
+                        txtPayLevel.Text = (PayGradesFiltered.Item(PayGradesFiltered.Count - 1).GradeLevel + 1).ToString
                     ElseIf _JobPayGradeID > 0 AndAlso Not _JobPayGrade Is Nothing Then
                         txtPayLevel.Text = _JobPayGrade.GradeLevel
                     Else
@@ -208,8 +212,8 @@ Public Class frmPayGradeEdit
             End If
         Else
             If _JobPayGradeList.Count > 0 Then
-                If IsNumeric(_JobPayGradeList.Item(_JobPayGradeList.Count - 1).GradeLevel) AndAlso _JobPayGradeID = 0 Then
-                    txtPayLevel.Text = (_JobPayGradeList.Item(_JobPayGradeList.Count - 1).GradeLevel + 1).ToString
+                If IsNumeric(PayGradesFiltered.Item(PayGradesFiltered.Count - 1).GradeLevel) AndAlso _JobPayGradeID = 0 Then
+                    txtPayLevel.Text = (PayGradesFiltered.Item(PayGradesFiltered.Count - 1).GradeLevel + 1).ToString
                 ElseIf _JobPayGradeID > 0 AndAlso Not _JobPayGrade Is Nothing Then
                     txtPayLevel.Text = _JobPayGrade.GradeLevel
                 Else
@@ -225,7 +229,7 @@ Public Class frmPayGradeEdit
     Public Sub txtPayLevel_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtPayLevel.KeyPress
         ' Letters are blocked and input stops past 3 characters. Other symbols still get through,
         ' so the Leave handler does the real check.
-        If txtPayLevel.Text.Length > 3 OrElse Char.IsLetter(CChar(e.KeyChar)) Then
+        If (txtPayLevel.Text.Length - txtPayLevel.SelectionLength >= 3 AndAlso Not Char.IsControl(e.KeyChar)) OrElse Char.IsLetter(CChar(e.KeyChar)) Then
             e.Handled = True
         End If
     End Sub
