@@ -36,7 +36,7 @@ Public Class frmPettyCashReporting
         Time = CDate(tmEnd.Value)
         EndDate = New Date(EndDate.Year, EndDate.Month, EndDate.Day, Time.Hour, Time.Minute, Time.Second)
 
-        ' A drawer must be selected; with none, SelectedItem is Nothing and this line throws.
+        ' A drawer must be selected; the View and Print handlers check this before calling.
         DrawerID = CInt(cmbCashDrawers.SelectedItem.DataValue)
 
         If chkCashCounts.Checked Then
@@ -90,6 +90,11 @@ Public Class frmPettyCashReporting
     End Sub
 
     Private Sub cmdPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
+        If cmbCashDrawers.SelectedItem Is Nothing Then
+            MessageBox.Show("Please select a cash drawer.", "Select a Cash Drawer")
+            Exit Sub
+        End If
+
         Dim Report As Boolean = RunReports(modPrinting.ViewPrintEnum.Print)
 
         If Report = False Then
@@ -98,6 +103,11 @@ Public Class frmPettyCashReporting
     End Sub
 
     Private Sub cmdView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdView.Click
+        If cmbCashDrawers.SelectedItem Is Nothing Then
+            MessageBox.Show("Please select a cash drawer.", "Select a Cash Drawer")
+            Exit Sub
+        End If
+
         Dim Report As Boolean = RunReports(modPrinting.ViewPrintEnum.View)
 
         ' Viewing closes the window after a report runs; printing keeps it open.
