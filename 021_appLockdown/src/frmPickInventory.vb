@@ -23,7 +23,7 @@ Public Class frmPickInventory
     Private Sub cmbInventoryLocations_SelectionChanged(sender As Object, e As EventArgs) Handles cmbInventoryLocations.SelectionChanged
         ' Cache the chosen entity here, because OK and the public property read this field rather
         ' than the combo.
-        _SelectedLocation = CType(cmbInventoryLocations.SelectedItem.DataValue, FinancialEntity)
+        _SelectedLocation = If(cmbInventoryLocations.SelectedItem Is Nothing, Nothing, CType(cmbInventoryLocations.SelectedItem.DataValue, FinancialEntity))
     End Sub
 
     Private Sub cmdOK_Click(sender As Object, e As EventArgs) Handles cmdOK.Click
