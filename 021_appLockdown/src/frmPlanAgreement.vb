@@ -89,7 +89,7 @@ Public Class frmPlanAgreement
             If _PaymentPlan Is Nothing Then
                 ' Setting SelectedIndex raises SelectionChanged. That handler recalculates
                 ' dtFirstPayDate, so the combo must be filled before anything reads the date.
-                cmbDueDate.SelectedIndex = 0
+                cmbDueDate.SelectedIndex = intSelectedIndex
             Else : cmbDueDate.SelectedIndex = intSelectedIndex
             End If
         End If
@@ -723,6 +723,7 @@ Public Class frmPlanAgreement
                             For Each plan As PaymentPlan In plans
                                 plan.DeactivatePlan(strComment)
                             Next
+                            Exit For
                         End If
                     Else
                         PaymentPlan = Nothing
@@ -759,6 +760,7 @@ Public Class frmPlanAgreement
             _PaymentPlan.PaymentAmount = nmMonthlyPayAmount.Value
             _PaymentPlan.DatePlanStart = dtFirstPayDate.Value
             _PaymentPlan.DayDue = cmbDueDate.SelectedItem.DataValue
+            If Not _PaymentPlan.IsConfirmed Then _PaymentPlan.NextDueDate = _PaymentPlan.DatePlanStart
             ' Any in-place edit clears confirmation, so the reprinted agreement has to be signed
             ' again.
             _PaymentPlan.IsConfirmed = False
