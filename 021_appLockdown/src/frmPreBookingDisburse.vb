@@ -190,6 +190,7 @@ Public Class frmPreBookingDisburse
         Dim lCash As Long
         Dim CheckID As Long
         Dim PreBookingIDs As List(Of Long)
+        Dim bCommitted As Boolean = False
 
 
         Try
@@ -233,6 +234,7 @@ Public Class frmPreBookingDisburse
                 ' Printing runs only after the commit, so the check and receipt refer to saved
                 ' records.
                 libLockdown.Globals.GlobalSettings.Database.CommitTransaction()
+                bCommitted = True
 
                 If optDisburse.CheckedItem.DataValue = "Check" _
                  Or optDisburse.CheckedItem.DataValue = "Split" Then
@@ -246,14 +248,19 @@ Public Class frmPreBookingDisburse
                 Call modPrinting.PrintReceipt(modPrinting.ViewPrintEnum.Print, lCash)
 
             Catch ex As Exception
-                'oops, reset.
-                Call libLockdown.Globals.GlobalSettings.Database.RollbackTransaction()
+                If bCommitted Then
+                    Call modGeneral.MsgBoxLog("Error Printing", modGeneral.ErrorMsgType.ErrorMsg, "The transaction was saved. Reprint the check or receipt if needed.", ex.Message)
+                Else
+                    'oops, reset.
+                    Call libLockdown.Globals.GlobalSettings.Database.RollbackTransaction()
 
-                Call modGeneral.MsgBoxLog("Error Saving Transaction", modGeneral.ErrorMsgType.ErrorMsg, "Try this again in a few minutes.  If the problem persists, contact technical support.", ex.Message)
+                    Call modGeneral.MsgBoxLog("Error Saving Transaction", modGeneral.ErrorMsgType.ErrorMsg, "Try this again in a few minutes.  If the problem persists, contact technical support.", ex.Message)
+                    Return False
+                End If
             End Try
 
-            ' Reached after both a committed save and a rolled-back one, because the inner handler
-            ' reports the error without rethrowing.
+            ' Reached only after a committed save, including one whose printing failed, because a
+            ' rolled-back save returns from the inner handler.
             ResetForm()
 
 
