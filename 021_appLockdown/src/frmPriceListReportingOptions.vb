@@ -34,18 +34,23 @@ Public Class frmPriceListReportingOptions
     End Sub
 
     Private Sub cmdSave_Click(sender As System.Object, e As System.EventArgs) Handles cmdSave.Click
-        ' Assignments run in order, so if one throws, the values before it stay set on the shared
-        ' options.
+        ' Assignments run in order; if one throws, the earlier values are put back on the shared
+        ' options and the form stays open.
+        Dim oldSendTo = GlobalSettings.UserOptions.ProductPricingChangeSendTo
+        Dim oldEnable = GlobalSettings.UserOptions.ProductPricingChangeEnable
+        Dim oldSendFrom = GlobalSettings.UserOptions.ProductPricingChangeSendFrom
         Try
             GlobalSettings.UserOptions.ProductPricingChangeSendTo = txtEmailTo.Text
             GlobalSettings.UserOptions.ProductPricingChangeEnable = chkPriceChangeReport.Checked
             GlobalSettings.UserOptions.ProductPricingChangeSendFrom = txtEmailFrom.Text
 
+            Me.Close()
         Catch ex As Exception
+            GlobalSettings.UserOptions.ProductPricingChangeSendTo = oldSendTo
+            GlobalSettings.UserOptions.ProductPricingChangeEnable = oldEnable
+            GlobalSettings.UserOptions.ProductPricingChangeSendFrom = oldSendFrom
             GenericTryAgainError("SAVE ERROR", ex)
         End Try
-
-        Me.Close()
 
 
     End Sub
