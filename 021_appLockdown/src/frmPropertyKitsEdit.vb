@@ -70,7 +70,7 @@ Public Class frmPropertyKitsEdit
             UpdateDisplay()
             Me.txtKitName.Focus()
         Catch ex As Exception
-
+            GenericTryAgainError("CREATE ERROR", ex)
         End Try
     End Sub
 
@@ -171,6 +171,8 @@ Public Class frmPropertyKitsEdit
                 End If
             Next
         Catch ex As Exception
+            GenericTryAgainError("LOAD ERROR", ex)
+            UpdateDisplay()
         End Try
     End Sub
 
