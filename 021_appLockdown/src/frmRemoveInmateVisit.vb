@@ -114,8 +114,8 @@ Public Class frmRemoveInmateVisit
                 ' unticked rows stay on the visit. Ticked rows hold the text "True", which
                 ' compares unequal to False.
                 If _DeletedInmates(Me.InmateList(I).EntityID) = False Then
+                    If I - J > 0 Then InmateList &= ", "
                     InmateList &= Me.InmateList(I).DisplayName
-                    If I < Me.InmateList.Count - 1 Then InmateList &= ", "
                     Continue For
                 End If
                 Dim InmateGUID As New VisitationLogService.RemoteInmateGUID
