@@ -63,12 +63,14 @@ Public Class frmRepeatBill
                 Me.cmdDelete.Enabled = True
                 Me.optVisibility.Visible = True
 
-                ' Any positive UserID shows as "Me Only", even when the bill belongs to a
-                ' different user.
+                ' A positive UserID shows as "Me Only" for the current user's own bills, and as
+                ' "User" when the bill belongs to a different user.
                 If _RepeatBill.UserID < 1 Then
                     optVisibility.CheckedIndex = 0
-                Else
+                ElseIf _RepeatBill.UserID = CInt(GlobalSettings.CurrentUser.UserID) Then
                     optVisibility.CheckedIndex = 1
+                Else
+                    optVisibility.CheckedIndex = 2
                 End If
             Else
                 optVisibility.CheckedIndex = 1
