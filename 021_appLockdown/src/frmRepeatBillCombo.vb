@@ -229,14 +229,14 @@ Public Class frmRepeatBillCombo
                         CheckNum = _Resident.BillInternalCombo(Nothing, BillParams.ToArray(GetType(Global.libLockdown.BillInternalParameters)), "Combo Bill" & vbNewLine & lblComment.Value, "", DateTime.Now, DateTime.Now)
                     End If
 
-                    Call modPrinting.PrintReceipt(modPrinting.ViewPrintEnum.Print, CheckNum, False, False)
+                    If Not Cancel Then Call modPrinting.PrintReceipt(modPrinting.ViewPrintEnum.Print, CheckNum, False, False)
                 Else
                     MsgBox("There are no items to bill.")
                     Cancel = True
                 End If
             Catch ex As Exception
                 WFMessage.Close()
-                Cancel = True
+                If CheckNum = 0 Then Cancel = True
                 MsgBox(ex.Message)
             End Try
         Else
@@ -246,8 +246,8 @@ Public Class frmRepeatBillCombo
         End If
 
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
-        ' The dialog closes only after a successful post. Every error or cancel path sets Cancel
-        ' so the entered amounts stay for another try.
+        ' The dialog closes only after a successful post. Every error or cancel path before the
+        ' charge is posted sets Cancel so the entered amounts stay for another try.
         If Cancel = False Then
             Me.Close()
         End If
