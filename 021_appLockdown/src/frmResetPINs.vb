@@ -28,7 +28,12 @@ Public Class frmResetPINs
         nmMinimumPasscode.Value = GlobalSettings.UserOptions.MinimumPasscode()
         nmPasscodeLength.Value = GlobalSettings.UserOptions.PasscodeLength()
         'Force standard mode on first loading.
-        cmbPINResetMode.SelectedText = "Standard"
+        For Each item As ValueListItem In cmbPINResetMode.Items
+            If item.DisplayText = "Standard" Then
+                cmbPINResetMode.SelectedItem = item
+                Exit For
+            End If
+        Next
     End Sub
 
 #End Region
