@@ -117,6 +117,7 @@ Public Class frmResidentMerge
                             Not Entity.IsActive AndAlso _
                             Entity.EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then
             MsgBox("The resident " & Entity.DisplayNameID & " is currently inactive.  You must reopen them to continue.")
+            _StartAccount = Nothing
             ucStartAccount.Clear()
             ucStartAccount.Focus()
         Else
@@ -131,6 +132,7 @@ Public Class frmResidentMerge
                            Not Entity.IsActive AndAlso _
                            Entity.EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then
             MsgBox("The resident " & Entity.DisplayNameID & " is currently inactive.  You must reopen them to continue.")
+            _TargetAccount = Nothing
             ucTargetAccount.Clear()
             ucTargetAccount.Focus()
         Else
