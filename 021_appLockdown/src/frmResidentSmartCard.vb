@@ -31,7 +31,7 @@ Public Class frmResidentSmartCard
             ' The reader is created once and reused on every poll until the form closes.
             If _SmartCard Is Nothing Then _SmartCard = InitializeSmartCardReader(scerror, Me)
 
-            scerror = _SmartCard.ReadCard
+            If _SmartCard IsNot Nothing Then scerror = _SmartCard.ReadCard
 
             If _SmartCard Is Nothing Then
                 _CardFound = False
