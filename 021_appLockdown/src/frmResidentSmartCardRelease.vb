@@ -40,6 +40,7 @@ Public Class frmResidentSmartCardRelease
         If _Resident Is Nothing Then
             MsgBox("Missing Resident", MsgBoxStyle.Critical)
             Dispose()
+            Return
         End If
 
         ' Only the configured smart card inventory counts. No match means the user can't reach it,
@@ -48,6 +49,7 @@ Public Class frmResidentSmartCardRelease
         If _Inventories.Count = 0 Then
             MsgBox("You do not have access to the inventory required to release the smart card.  Please contact your Lockdown Administrator if you have received this in error.", MsgBoxStyle.Information)
             Dispose()
+            Return
         End If
         ' The filter is dropped again so the list holds every inventory loaded in
         ' LoadInventoryCombo.
@@ -152,6 +154,7 @@ Public Class frmResidentSmartCardRelease
                 ' The form closes only on success. On failure it stays open for another try.
                 If ReturnCode Then Dispose()
             Catch ex As Exception
+                MsgBox("The Smart Card could not be released:" & vbCrLf & vbCrLf & ex.Message, MsgBoxStyle.Critical)
 
             End Try
         Else
