@@ -44,6 +44,7 @@ Public Class frmSavingsTransfer
             If _Resident Is Nothing Then
                 MessageBox.Show("A resident was not specified for the savings transfer.")
                 Me.Close()
+                Return
             End If
 
             Call LoadSavingsTypes()
@@ -93,7 +94,9 @@ Public Class frmSavingsTransfer
             cmbSavingsType.Items.Add(item)
         End If
 
-        cmbSavingsType.SelectedIndex = 0
+        If cmbSavingsType.Items.Count > 0 Then
+            cmbSavingsType.SelectedIndex = 0
+        End If
 
     End Sub
 
@@ -174,5 +177,6 @@ Public Class frmSavingsTransfer
             SavingsSplit.Comment = "Manual savings draw split."
             SavingsSplit.ShowDialog()
         End If
+        SavingsSplit.Dispose()
     End Sub
 End Class
