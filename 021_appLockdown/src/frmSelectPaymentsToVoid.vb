@@ -30,7 +30,7 @@ Public Class frmSelectPaymentsToVoid
                 MsgBox("Select a transaction to void.")
             Else
 
-                If MessageBox.Show("This will void all selected debt payments.  The process cannot be reversed.  Are you sure you want to continue?", "", MessageBoxButtons.YesNo, MessageBoxIcon.None, MessageBoxDefaultButton.Button3) = DialogResult.Yes Then
+                If MessageBox.Show("This will void all selected debt payments.  The process cannot be reversed.  Are you sure you want to continue?", "", MessageBoxButtons.YesNo, MessageBoxIcon.None, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
 
                     Try
                         ' Every void runs inside one database transaction, so either all selected
