@@ -23,6 +23,8 @@ Public Class frmSelvinixBondingBusinessRules
         Else
             If ValidateRules.Length > 0 Then
                 MessageBox.Show("There was a problem saving." & vbNewLine & ValidateRules)
+            ElseIf cmbRules.SelectedIndex < 0 Then
+                MsgBox("Please select a rule to save first, or press Add to add a new rule.")
             Else
                 ' copy the rules vars to the options
                 GlobalSettings.UserOptions.SelvinixBusinessRulesForAgenciesLocation = txtSelvinixBusinessRulesFolder.Text
