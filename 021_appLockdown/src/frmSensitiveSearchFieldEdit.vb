@@ -35,6 +35,13 @@ Public Class frmSensitiveSearchFieldEdit
     End Sub
 
     Private Sub cmdOK_Click(sender As Object, e As EventArgs) Handles cmdOK.Click
+        Dim SelectedTypeEXL As SensitiveSearchFieldEnum = CType(Me.cmbSearchField.SelectedItem.DataValue, SensitiveSearchFieldEnum)
+        If SelectedTypeEXL <> SensitiveSearchFieldEnum.Birthday AndAlso _
+            SelectedTypeEXL <> SensitiveSearchFieldEnum.Booking_Date AndAlso _
+            IsNothing(Me.cmbFieldLength.SelectedItem) = True Then
+            MsgBox("There is no length left for this field within the search ID.  You will not be able to save the field in this state.")
+            Return
+        End If
         ' This validation must run before the fields are read, because for date types it is the
         ' only place that sets _DateLength.
         If ValidateValueField() = True Then
