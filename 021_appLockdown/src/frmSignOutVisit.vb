@@ -52,7 +52,7 @@ Partial Public Class frmSignOutVisit
                 If libLockdown.Globals.GlobalSettings.CurrentUser.IsAllowed(UserAccessFlag.OverrideVisitSignInTime) Then
                     ' Compares against the visit freshly read from the server, not the Visit
                     ' property, so only a time that really differs is sent.
-                    If visitData.DateTimeVisited <> strSignInTime Then
+                    If New Date(visitData.DateTimeVisited.Year, visitData.DateTimeVisited.Month, visitData.DateTimeVisited.Day, visitData.DateTimeVisited.Hour, visitData.DateTimeVisited.Minute, 0) <> strSignInTime Then
                         Dim res As libLockdown.VisitationLogService.wsSaveRemoteTransactionResponse = _WS.OverrideVisitSignIn(libLockdown.Globals.GlobalSettings.UserOptions.VisitationLogToken(""), libLockdown.Globals.GlobalSettings.UserOptions.CreditCardSiteCode(""), visitData.VisitID, strSignInTime, libLockdown.Globals.GlobalSettings.CurrentUser.UserID, DateNow(), libLockdown.WSTokenManager.GetServiceAnswerComponents(Of libLockdown.VisitationLogService.AnswerComponents)(GetCreds()))
                         If res.ResultCode = 0 Then
                             boolSaveResult = True
