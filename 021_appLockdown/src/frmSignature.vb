@@ -206,7 +206,7 @@ Public Class frmSignature
         Dim length As Long = memoryStream.Length
         Dim buffer() As Byte = memoryStream.GetBuffer
         ' The result is "<byte count>:<base64>". For example, the bytes 61 62 63 give "3:YWJj".
-        Return (CStr(buffer.Length) & ":" & Convert.ToBase64String(buffer, 0, buffer.Length))
+        Return (CStr(length) & ":" & Convert.ToBase64String(buffer, 0, CInt(length)))
     End Function
 
     Private Sub timPoll_Elapsed(ByVal sender As System.Object, ByVal e As System.Timers.ElapsedEventArgs) Handles timPoll.Elapsed
