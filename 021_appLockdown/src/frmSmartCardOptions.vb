@@ -94,7 +94,7 @@ Public Class frmSmartCardOptions
         cmbLostCardFund.SelectedIndex = i
         cmbStolenCardFund.SelectedIndex = i
 
-        For Each Fund In Globals.GlobalSettings.SiteFunds
+        For Each Fund In FundDropDown
             li = New Infragistics.Win.ValueListItem
             li.DisplayText = Fund.DisplayName
             li.DataValue = Fund.EntityID
