@@ -139,13 +139,13 @@ Public Class frmSpecialProductSelect
                 Case QuickDates.LastMonth
                     ' In January, last month starts in December of the previous year.
                     If Today.Month = 1 Then
-                        dtStart = CDate("12/01/" & Today.Year - 1)
+                        dtStart = New Date(Today.Year - 1, 12, 1)
                     Else
-                        dtStart = CDate(Today.Month - 1 & "/01/" & Today.Year)
+                        dtStart = New Date(Today.Year, Today.Month - 1, 1)
                     End If
                     ' The day before the first of this month is the last day of last month,
                     ' whatever that month's length.
-                    dtEnd = CDate(Today.Month & "/01/" & Today.Year).Subtract(New TimeSpan(1, 0, 0, 0))
+                    dtEnd = New Date(Today.Year, Today.Month, 1).Subtract(New TimeSpan(1, 0, 0, 0))
                 Case QuickDates.YearToDate
                     dtStart = Today.Subtract(New TimeSpan(Today.DayOfYear - 1, 0, 0, 0))
                     dtEnd = Today

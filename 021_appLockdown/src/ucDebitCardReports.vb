@@ -180,13 +180,13 @@ Public Class ucDebitCardReports
                     ' January has no earlier month in the same year, so it rolls back to December
                     ' of last year.
                     If Today.Month = 1 Then
-                        dtStart = CDate("12/01/" & Today.Year - 1)
+                        dtStart = New Date(Today.Year - 1, 12, 1)
                     Else
-                        dtStart = CDate(Today.Month - 1 & "/01/" & Today.Year)
+                        dtStart = New Date(Today.Year, Today.Month - 1, 1)
                     End If
                     ' The end is the day before the first of this month, so on any day in March it
                     ' is the last day of February.
-                    dtEnd = CDate(Today.Month & "/01/" & Today.Year).Subtract(New TimeSpan(1, 0, 0, 0))
+                    dtEnd = New Date(Today.Year, Today.Month, 1).Subtract(New TimeSpan(1, 0, 0, 0))
                 Case QuickDates.YearToDate
                     ' On day 40 of the year this subtracts 39 days, giving January 1.
                     dtStart = Today.Subtract(New TimeSpan(Today.DayOfYear - 1, 0, 0, 0))

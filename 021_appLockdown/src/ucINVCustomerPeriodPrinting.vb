@@ -562,16 +562,15 @@ Public Class ucINVCustomerPeriodPrinting
                     startdate = Today().Subtract(New TimeSpan(Today.Day - 1, 0, 0, 0))
                     Enddate = Today()
 
-                ' The dates are built from "M/01/yyyy" strings, so CDate needs a month-first
-                ' culture. January wraps to December 1 of the previous year. The end is the day
-                ' before the 1st of the current month.
+                ' January wraps to December 1 of the previous year. The end is the day before the
+                ' 1st of the current month.
                 Case QuickDates.LastMonth
                     If Today.Month = 1 Then
-                        startdate = CDate("12/01/" & Today.Year - 1)
+                        startdate = New Date(Today.Year - 1, 12, 1)
                     Else
-                        startdate = CDate(Today.Month - 1 & "/01/" & Today.Year)
+                        startdate = New Date(Today.Year, Today.Month - 1, 1)
                     End If
-                    Enddate = CDate(Today.Month & "/01/" & Today.Year).Subtract(New TimeSpan(1, 0, 0, 0))
+                    Enddate = New Date(Today.Year, Today.Month, 1).Subtract(New TimeSpan(1, 0, 0, 0))
 
                 Case QuickDates.YearToDate
                     startdate = (Today().Subtract(New TimeSpan(Today.DayOfYear - 1, 0, 0, 0)))

@@ -517,15 +517,13 @@ Public Class ucINVSalesPrinting
 
                     ' In January the previous month is December of the year before.
                     If Today.Month = 1 Then
-                        StartDate = "12/01/" & Today.Year - 1
+                        StartDate = New Date(Today.Year - 1, 12, 1)
                     Else
-                        ' The "M/01/yyyy" string is converted to a Date using the current culture,
-                        ' so it relies on month-first date order.
-                        StartDate = Today.Month - 1 & "/01/" & Today.Year
+                        StartDate = New Date(Today.Year, Today.Month - 1, 1)
                     End If
                     ' The day before the 1st of this month is the last day of last month, whether
                     ' that month has 28, 30 or 31 days.
-                    EndDate = CDate(Today.Month & "/01/" & Today.Year).Subtract(New TimeSpan(1, 0, 0, 0))
+                    EndDate = New Date(Today.Year, Today.Month, 1).Subtract(New TimeSpan(1, 0, 0, 0))
 
                 Case QuickDates.YearToDate
                     ' DayOfYear counts 1 January as 1, so this lands on 1 January.

@@ -808,14 +808,12 @@ Public Class ucInvoicePrinting
                     dtEnd = Today
 
                 Case QuickDates.LastMonth
-                    ' CDate parses these strings by the current culture, which must read month
-                    ' first.
                     If Today.Month = 1 Then
-                        dtStart = CDate("12/01/" & Today.Year - 1)
+                        dtStart = New Date(Today.Year - 1, 12, 1)
                     Else
-                        dtStart = CDate(Today.Month - 1 & "/01/" & Today.Year)
+                        dtStart = New Date(Today.Year, Today.Month - 1, 1)
                     End If
-                    dtEnd = CDate(Today.Month & "/01/" & Today.Year)
+                    dtEnd = New Date(Today.Year, Today.Month, 1)
                     ' The first of this month minus one day is the last day of last month. In
                     ' March that is February 28 or 29.
                     dtEnd = dtEnd.Subtract(New TimeSpan(1, 0, 0, 0))

@@ -485,13 +485,13 @@ Public Class ucPRITANIXReporting
                     ' In January the previous month is December of the prior year, so the year is
                     ' rolled back too.
                     If Date.Today.Month = 1 Then
-                        vStartDate = CDate(("12/01/" & (Date.Today.Year - 1).ToString))
+                        vStartDate = New Date(Date.Today.Year - 1, 12, 1)
                     Else
-                        vStartDate = CDate(((Date.Today.Month - 1).ToString & "/01/" & Date.Today.Year.ToString))
+                        vStartDate = New Date(Date.Today.Year, Date.Today.Month - 1, 1)
                     End If
                     ' The first of the current month minus one day is always the last day of the
                     ' previous month, whether that month has 28, 29, 30 or 31 days.
-                    vEndDate = CDate((Date.Today.Month.ToString & "/01/" & Date.Today.Year.ToString)).Subtract(New TimeSpan(1, 0, 0, 0))
+                    vEndDate = New Date(Date.Today.Year, Date.Today.Month, 1).Subtract(New TimeSpan(1, 0, 0, 0))
                 Case ucPRITANIXReporting.QuickDates.LastWeek
                     ' DayOfWeek counts Sunday as 0, so going back DayOfWeek + 7 days lands on the
                     ' Sunday of the previous week. For example, on a Wednesday (3) it goes back 10

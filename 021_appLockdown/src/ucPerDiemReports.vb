@@ -220,16 +220,15 @@ Public Class ucPerDiemReports
                 dateEnd = Today()
 
             Case QuickDates.LastMonth
-                ' January wraps to December of the prior year. These strings are written month
-                ' first, so CDate must read them as month/day.
+                ' January wraps to December of the prior year.
                 If Today.Month = 1 Then
-                    dateStart = CDate("12/01/" & CStr(Today.Year - 1))
+                    dateStart = New Date(Today.Year - 1, 12, 1)
                 Else
-                    dateStart = CDate(CStr(Today.Month - 1) & "/01/" & CStr(Today.Year))
+                    dateStart = New Date(Today.Year, Today.Month - 1, 1)
                 End If
                 ' The day before the first of this month is the last day of last month, whatever
                 ' its length.
-                dateEnd = CDate(CStr(Today.Month) & "/01/" & CStr(Today.Year)).Subtract(New TimeSpan(1, 0, 0, 0))
+                dateEnd = New Date(Today.Year, Today.Month, 1).Subtract(New TimeSpan(1, 0, 0, 0))
 
             Case QuickDates.YearToDate
                 dateStart = Today.Subtract(New TimeSpan(Today.DayOfYear - 1, 0, 0, 0))

@@ -116,12 +116,12 @@ Partial Public Class ucQuickDates
                 Case QuickDates.LastMonth
                     ' In January, the previous month is December of the prior year.
                     If Today.Month = 1 Then
-                        tDateStart = CDate("12/01/" & CStr(Today.Year - 1))
+                        tDateStart = New Date(Today.Year - 1, 12, 1)
                     Else
-                        tDateStart = CDate(CStr(Today.Month - 1) & "/01/" & CStr(Today.Year))
+                        tDateStart = New Date(Today.Year, Today.Month - 1, 1)
                     End If
                     ' The day before the first of this month is the last day of last month.
-                    tDateEnd = CDate(CStr(Today.Month) & "/01/" & CStr(Today.Year))
+                    tDateEnd = New Date(Today.Year, Today.Month, 1)
                     tDateEnd = tDateEnd.Subtract(New TimeSpan(1, 0, 0, 0))
                 Case QuickDates.YearToDate
                     tDateStart = Today.Subtract(New TimeSpan(Today.DayOfYear - 1, 0, 0, 0))

@@ -365,13 +365,13 @@ Partial Public Class ucResBalancePrinting
                     ' January has no earlier month in the same year, so it wraps to December 1 of
                     ' the previous year.
                     If Today.Month = 1 Then
-                        StartDate = CDate("12/01/" & (Today.Year - 1))
+                        StartDate = New Date(Today.Year - 1, 12, 1)
                     Else
-                        StartDate = CDate("" & Today.Month - 1 & "/01/" & Today.Year)
+                        StartDate = New Date(Today.Year, Today.Month - 1, 1)
                     End If
                     ' The first of this month minus one day is the last day of the previous month.
                     ' In March that gives February 28, or February 29 in a leap year.
-                    EndDate = CDate("" & Today.Month & "/01/" & Today.Year).Subtract(New TimeSpan(1, 0, 0, 0))
+                    EndDate = New Date(Today.Year, Today.Month, 1).Subtract(New TimeSpan(1, 0, 0, 0))
 
                 Case QuickDates.YearToDate
                     ' Going back DayOfYear - 1 days gives January 1 of the current year.
