@@ -47,7 +47,7 @@ Public Class frmStationConfig
         End If
 
         If GlobalSettings.StationConfig.SharedFolderLocal.Length < 1 Then
-            GlobalSettings.StationConfig.ServerSharedFolder = GlobalSettings.StationConfig.StationConfigSharedFolder
+            GlobalSettings.StationConfig.SharedFolderLocal = GlobalSettings.StationConfig.StationConfigSharedFolder
         End If
 
         GlobalSettings.StationConfig.IsServer = False
@@ -335,6 +335,10 @@ Public Class frmStationConfig
 
     Private Sub frmStationConfig_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
 
+        If Not _AutoConfigTimer Is Nothing Then
+            _AutoConfigTimer.Dispose()
+            _AutoConfigTimer = Nothing
+        End If
         Connection.StopListening(Connection.AllExistingLocalListeners())
         NetworkComms.RemoveGlobalIncomingPacketHandler("LDSRVRESP")
 
