@@ -125,7 +125,11 @@ Public Class frmTagEdit
     Private Sub cmbTags_SelectionChanged(sender As Object, e As EventArgs) Handles cmbTags.SelectionChanged
         ' DataValue holds the Tag object itself, so edits are made on that instance until Save
         ' writes them.
-        _Tag = cmbTags.SelectedItem.DataValue
+        If cmbTags.SelectedItem Is Nothing Then
+            _Tag = Nothing
+        Else
+            _Tag = cmbTags.SelectedItem.DataValue
+        End If
 
         UpdateDisplay()
 
