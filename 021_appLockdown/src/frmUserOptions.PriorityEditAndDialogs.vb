@@ -39,7 +39,7 @@ Partial Public Class frmUserOptions
 
                         If HiAcct > 0 Then
 
-                            If Account.Balance > HiBal Then
+                            If Account.Balance <= HiBal Then
                                 DelAccounts.DBFind(True, libLockdown.AccountList.DBFindEnum.AccountID, Account.AccountID)
                             Else
                                 DelAccounts.DBFind(True, libLockdown.AccountList.DBFindEnum.AccountID, HiAcct)
@@ -260,6 +260,8 @@ Partial Public Class frmUserOptions
             Case clDatabase.Registry.Priority.User
                 EditPic.Image = picPriorityUserMaster.Image
         End Select
+
+        EditForm.Dispose()
     End Sub
     Private Sub LoadPriorityEditTypes()
         _PriorityEditTypes.Add(GetType(Infragistics.Win.UltraWinEditors.UltraCheckEditor))
