@@ -28,8 +28,8 @@ Partial Public Class frmUserSecurity
         ' preset or manual edit left there.
         Select Case cmbAccessLevel.Text.Trim.ToUpper
             ' Ticks every box, including chkAdmin and chkSettlements. This is the only branch that
-            ' ticks chkAdmin and the only one that touches chkSettlements at all. Each branch
-            ' after this sets the same 120 boxes, while this one sets 121.
+            ' ticks chkAdmin and the only one that ticks chkSettlements. Each branch
+            ' after this sets the same 121 boxes.
             Case "ADMINISTRATOR"
                 ' chkAdmin is set True only in this branch. FULL ACCESS and every lower preset
                 ' clear it explicitly.
@@ -116,8 +116,8 @@ Partial Public Class frmUserSecurity
                 Me.chkPayrollPay.Checked = True
                 Me.chkPayrollEdit.Checked = True
 
-                ' chkSettlements appears only in this branch. Choosing any other preset leaves
-                ' that box as it was before the choice.
+                ' chkSettlements is ticked only in this branch. Every other preset clears
+                ' that box.
                 Me.chkSettlements.Checked = True
                 ' chkViewClosedAccounts is ticked in every preset, including ORDER ENTRY ONLY and
                 ' RESIDENT VIEW ONLY.
@@ -176,14 +176,15 @@ Partial Public Class frmUserSecurity
                 Me.chkEditVendingMachines.Checked = True
                 Me.chkAuthenticationAuditReports.Checked = True
 
-            ' Matches ADMINISTRATOR except that chkAdmin is cleared and chkSettlements is not
-            ' touched. Every other box is ticked. The boxes are listed in a slightly different
+            ' Matches ADMINISTRATOR except that chkAdmin and chkSettlements are
+            ' cleared. Every other box is ticked. The boxes are listed in a slightly different
             ' order from the ADMINISTRATOR branch, so compare the two by name, not by position.
             Case "FULL ACCESS"
 
                 ' Cleared explicitly so that moving down from ADMINISTRATOR removes the admin
                 ' flag, not just the extra boxes.
                 Me.chkAdmin.Checked = False
+                Me.chkSettlements.Checked = False
                 Me.chkProgramOptions.Checked = True
                 Me.chkCashDisburse.Checked = True
                 Me.chkCashDrawer.Checked = True
@@ -325,6 +326,7 @@ Partial Public Class frmUserSecurity
                 ' The preset only changes through user selection. Clearing here is what takes away
                 ' rights left over from a higher preset picked earlier in the same session.
                 Me.chkAdmin.Checked = False
+                Me.chkSettlements.Checked = False
                 Me.chkProgramOptions.Checked = False
                 Me.chkCashDisburse.Checked = True
                 Me.chkCashDrawer.Checked = False
@@ -470,6 +472,7 @@ Partial Public Class frmUserSecurity
             Case "TRANSACTION ENTRY"
 
                 Me.chkAdmin.Checked = False
+                Me.chkSettlements.Checked = False
                 Me.chkProgramOptions.Checked = False
                 Me.chkCashDisburse.Checked = True
                 Me.chkCashDrawer.Checked = False
@@ -616,6 +619,7 @@ Partial Public Class frmUserSecurity
             Case "ORDER ENTRY ONLY"
 
                 Me.chkAdmin.Checked = False
+                Me.chkSettlements.Checked = False
                 Me.chkProgramOptions.Checked = False
                 Me.chkCashDisburse.Checked = False
                 Me.chkCashDrawer.Checked = False
@@ -760,6 +764,7 @@ Partial Public Class frmUserSecurity
             Case "RESIDENT VIEW ONLY"
 
                 Me.chkAdmin.Checked = False
+                Me.chkSettlements.Checked = False
                 Me.chkProgramOptions.Checked = False
                 Me.chkCashDisburse.Checked = False
                 Me.chkCashDrawer.Checked = False
