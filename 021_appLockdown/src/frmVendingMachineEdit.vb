@@ -114,7 +114,7 @@ Public Class frmVendingMachineEdit
 
         ' "Unknown" is added only when the stored GUID matches no entry in WebMachines. It goes
         ' first and is selected, so the old link is kept unless the user picks another.
-        If (Not IsNothing(VMachine)) AndAlso (VMachine.GUIDReference <> Guid.Empty.ToString("D")) Then
+        If (Not IsNothing(VMachine)) AndAlso (Not String.IsNullOrEmpty(VMachine.GUIDReference)) AndAlso (VMachine.GUIDReference <> Guid.Empty.ToString("D")) Then
             Dim webMachine As LockdownTransactionsWeb.GetVendingMachinesResult = (From M In WebMachines
                                                                                   Where M.VendingMachineGuid.ToString("D") = VMachine.GUIDReference).FirstOrDefault()
             If IsNothing(webMachine) Then
@@ -216,13 +216,12 @@ Public Class frmVendingMachineEdit
 
     Private Sub cmbWebVendingMachines_SelectionChanged(sender As Object, e As EventArgs) Handles cmbWebVendingMachines.SelectionChanged
         If (_bLoading = False) Then
-            ' Unlinking always shows inactive. Linking shows active only for a saved machine
-            ' stored as inactive.
+            ' Unlinking always shows inactive. Linking shows active for a saved machine.
             If (Me.cmbWebVendingMachines.SelectedItem.DataValue = Guid.Empty.ToString("D")) Then
                 ShowInactive()
             Else
                 If (Not IsNothing(VMachine)) Then
-                    If (VMachine.IsActive = False) Then ShowActive()
+                    ShowActive()
                 End If
             End If
         End If
