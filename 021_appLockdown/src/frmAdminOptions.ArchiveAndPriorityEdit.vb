@@ -340,7 +340,7 @@ Partial Public Class frmAdminOptions
 	Private Sub EditPriority(ByVal sender As Object, ByVal e As System.EventArgs)
 
 		Dim frmEditPriority As New frmEditPriority
-		frmEditPriority.Opacity = 75
+		frmEditPriority.Opacity = 0.75
 
 		Dim pic As ucPictureBox = CType(sender, ucPictureBox)
 		Dim parent As Control = pic.DataValue

@@ -227,7 +227,7 @@ Partial Public Class frmUserOptions
         Dim OrigBackColor As Color
         Dim FullColor As Color
 
-        EditForm.Opacity = 75
+        EditForm.Opacity = 0.75
         EditPic = DirectCast(sender, ucPictureBox)
         OptControl = DirectCast(EditPic.DataValue, Control)
         OrigBackColor = OptControl.BackColor

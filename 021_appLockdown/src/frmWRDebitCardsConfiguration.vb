@@ -391,6 +391,8 @@ Public Class frmWRDebitCardsConfiguration
                         AddPriorityEditControl(objButton, Me)
                     Next
                 End If
+            Else
+                DeactivatePriorityIcons()
             End If
         Else
             DeactivatePriorityIcons()
@@ -491,7 +493,7 @@ Public Class frmWRDebitCardsConfiguration
         Dim PriorityPictureBox As ucPictureBox = CType(sender, ucPictureBox)
         Dim TargetControl As System.Windows.Forms.Control = PriorityPictureBox.DataValue
         Dim BackColor As System.Drawing.Color
-        NewPriorityForm.Opacity = 75.0
+        NewPriorityForm.Opacity = 0.75
 
         BackColor = TargetControl.BackColor
         TargetControl.BackColor = Color.Red
@@ -515,6 +517,8 @@ Public Class frmWRDebitCardsConfiguration
             Case clDatabase.Registry.Priority.User
                 PriorityPictureBox.Image = Me.picPriorityUserMaster.Image
         End Select
+
+        NewPriorityForm.Dispose()
     End Sub
 
     Private Sub Priority_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
