@@ -219,6 +219,11 @@ Public Class frmWRDebitEnroll
                             Cursor.Current = Cursors.Default
                         End Try
 
+                        If Errors <> "" Then
+                            MsgBox(Errors, vbExclamation, "Per Diem Card Registration")
+                            Exit Sub
+                        End If
+
                         MessageBox.Show("Per Diem Card Registered")
                         ' On a modal form this closes the dialog once the handler returns, but the
                         ' direct-deposit step below still runs first.
@@ -250,6 +255,11 @@ Public Class frmWRDebitEnroll
                             Finally
                                 Cursor.Current = Cursors.Default
                             End Try
+
+                            If Errors <> "" Then
+                                MsgBox(Errors, vbExclamation, "Direct Deposit Card Registration")
+                                Exit Sub
+                            End If
 
                             MessageBox.Show("Direct Deposit Card Registered")
                             Me.DialogResult = DialogResult.OK
