@@ -232,8 +232,8 @@ Public Class frmWait
 
     Private Sub frmWait_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         If Not _Entity Is Nothing Then
-            RemoveHandler FinancialEntity.INVMaximumChanged, AddressOf MaximumChanged
-            RemoveHandler FinancialEntity.INVProgressUpdate, AddressOf ProgressUpdate
+            RemoveHandler FinancialEntity.MaximumChanged, AddressOf MaximumChanged
+            RemoveHandler FinancialEntity.ProgressUpdate, AddressOf ProgressUpdate
         End If
 
         If _Import IsNot Nothing Then
@@ -264,6 +264,7 @@ Public Class frmWait
         If _Invoice IsNot Nothing Then
             RemoveHandler _Invoice.MaximumChanged, AddressOf MaximumChanged
             RemoveHandler _Invoice.ProgressUpdate, AddressOf ProgressUpdate
+            RemoveHandler _Invoice.NewMessage, AddressOf NewMessage
         End If
     End Sub
 End Class
