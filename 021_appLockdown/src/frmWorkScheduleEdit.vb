@@ -209,7 +209,7 @@ Public Class frmWorkScheduleEdit
                 ' the edit path.
                 _WorkRelease = Nothing
             Else
-                Exit Sub
+                Exit While
             End If
 
         End While
