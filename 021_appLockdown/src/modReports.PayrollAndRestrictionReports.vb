@@ -396,12 +396,17 @@ Partial Module modReports
         ' or after the MaxDayDate(EndDate) cutoff, then returns the rows of types 12000, 12001,
         ' 14000 or 14001 at that same DateWritten.
         reader = GlobalSettings.Database.GetReader("SELECT EntityID, TransactionType FROM Transactions T1, Entities E1 where DateWritten >= '" & MaxDayDate(EndDate) & "' and EntityID = PrimaryEntityID and DateWritten = (Select MIN(DateWritten) from Transactions T2 where E1.EntityID = T2.PrimaryEntityID and TransactionType in (12000, 14000, 14001) and DateWritten >='" & MaxDayDate(EndDate) & "') and TransactionType in (12000, 12001, 14000, 14001)")
-        While reader.Read
-            ' Hashtable.Add throws on a repeated key, so the query must yield at most one row per
-            ' EntityID; the report looks up each resident's type in ResidentHash.
-            ht.Add(reader("EntityID"), reader("TransactionType"))
-        End While
-        reader.Close()
+        Try
+            While reader.Read
+                ' Only the first row for each EntityID is kept; the report looks up each
+                ' resident's type in ResidentHash.
+                If Not ht.ContainsKey(reader("EntityID")) Then
+                    ht.Add(reader("EntityID"), reader("TransactionType"))
+                End If
+            End While
+        Finally
+            reader.Close()
+        End Try
         accounts.DBFind(True, AccountList.DBFindEnum.AllByNumber, "2000")
 
         Dim f As New rptResidentBalancesDOC
