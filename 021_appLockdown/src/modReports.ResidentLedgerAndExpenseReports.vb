@@ -43,12 +43,15 @@ Partial Module modReports
                          "and TransactionType in (" & Transaction.TransactionType.IndigentAvailBalance & ", " & Transaction.TransactionType.IndigentClosedBalance & ", " & Transaction.TransactionType.ClosingCreditBal & ", " & Transaction.TransactionType.ClosingDebitBal & ")"
 
         theRec = GlobalSettings.Database.GetReader(strWhere)
-        While theRec.Read
-            ' Keys are EntityIDs, and Hashtable.Add throws if one entity returns two rows, for
-            ' example two qualifying transactions sharing the same DateWritten.
-            theResidentHash.Add(theRec.Item("EntityID"), theRec.Item("TransactionType"))
-        End While
-        theRec.Close()
+        Try
+            While theRec.Read
+                ' Keys are EntityIDs, and only the first row is kept if one entity returns two rows, for
+                ' example two qualifying transactions sharing the same DateWritten.
+                If Not theResidentHash.ContainsKey(theRec.Item("EntityID")) Then theResidentHash.Add(theRec.Item("EntityID"), theRec.Item("TransactionType"))
+            End While
+        Finally
+            theRec.Close()
+        End Try
 
         theAcctList.DBFind(True, AccountList.DBFindEnum.AllByNumber, "2000")
 
@@ -107,6 +110,7 @@ Partial Module modReports
         theRec = GlobalSettings.Database.GetReader(strWhere)
         While theRec.Read
             Dim TransactionDate As Date = CDate(theRec.Item("DateWritten"))
+            If theResidentHash.ContainsKey(theRec.Item("EntityID")) Then Continue While
             ' Current residents are those whose latest marker is IndigentAvailBalance or
             ' ClosingDebitBal. Former residents are those whose latest marker is ClosingCreditBal
             ' or IndigentClosedBalance. Any other list type keeps every row. The hashtable and
@@ -216,6 +220,7 @@ Partial Module modReports
         theRec = GlobalSettings.Database.GetReader(strWhere)
         While theRec.Read
             Dim TransactionDate As Date = CDate(theRec.Item("DateWritten"))
+            If theResidentHash.ContainsKey(theRec.Item("EntityID")) Then Continue While
             Select Case ResListType
                 Case ResidentListType.CurrentResidents
                     If theRec.Item("TransactionType") = Transaction.TransactionType.IndigentAvailBalance OrElse theRec.Item("TransactionType") = Transaction.TransactionType.ClosingDebitBal Then
@@ -469,7 +474,7 @@ Partial Module modReports
         If PeriodEnum = modPrinting.enumTrialBalancePeriod.Year_To_Date Then
             ' First day of the current month, found as Today minus (Day - 1) days. On the 17th,
             ' going back 16 days gives the 1st. Only the year-to-date period sets this value.
-            theRpt.CurrMonthStartDate = MaxDayDate(Today.Subtract(New TimeSpan(Today.Day - 1, 0, 0, 0)))
+            theRpt.CurrMonthStartDate = Today.Subtract(New TimeSpan(Today.Day - 1, 0, 0, 0))
         End If
         ShowReport(Destination, theRpt, "", 1)
 
