@@ -112,7 +112,8 @@ Partial Module modReports
             CustomerName = Customer.DisplayName
             SubTitle = "Invoice Reference: " & UnpaidList(0).CustomerInvoiceReference & "   Dated: " & UnpaidList(0).DatePosted.ToShortDateString
         Else
-            UnpaidList = modReports.GetInvoicesForPeriodReports(Customer, New FinancialEntityList, dtStart, dtEnd, ViewCredits, CollectView, IndigentView, CustomerName, VendingView)
+            CustomerList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Customer.EntityID)  'the given customer, so the single-customer query runs
+            UnpaidList = modReports.GetInvoicesForPeriodReports(Customer, CustomerList, dtStart, dtEnd, ViewCredits, CollectView, IndigentView, CustomerName, VendingView)
             SubTitle = "Invoices " & dtStart.ToShortDateString & " to " & dtEnd.ToShortDateString
         End If
         ResidentList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident, True)
@@ -284,7 +285,8 @@ Partial Module modReports
                 End If
             Next
 
-            ' Warning only; the report still runs after the box is closed.
+            ' Warning only; the report still runs after the box is closed. Locations(0) is the blank
+            ' Location1 that the list starts with and gets no column, so nine entries are eight locations.
             If GlobalSettings.UserOptions.TelmerioOrderExportEnabled("") = True AndAlso Not Locations.Count <= 9 Then
                 MessageBox.Show("This report is made for eight or less locations. Running more than eight will give reporting errors.", "Warning!", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
