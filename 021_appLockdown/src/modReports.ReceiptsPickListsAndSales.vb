@@ -159,7 +159,7 @@ Partial Module modReports
 
             ' An empty ResidentSSN leaves the filter blank, so every resident on the invoice is
             ' included.
-            If ResidentSSN.Length > 0 Then
+            If ResidentSSN.Trim.Length > 0 Then
                 ' A trimmed value ending in a digit is treated as an SSN and matched exactly, with
                 ' single quotes doubled for the filter literal. Anything else, such as "Smith", is
                 ' treated as a last name and matched by Soundex code.
