@@ -143,13 +143,14 @@ Partial Module modReports
         ' selected visit, not on the fetched rows.
         tmpUsers.DBFind(UserList.DBFindEnum.ByUserID, Visit.UserID)
 
-        If x IsNot Nothing AndAlso tmpUsers IsNot Nothing Then
+        If x IsNot Nothing Then
             If x.Length > 0 Then
                 Dim rptVisit As New rptVisit
                 rptVisit.Visits = x
                 rptVisit.Visitor = Visitor
-                ' The report gets the first user the lookup returned.
-                rptVisit.User = tmpUsers(0)
+                ' The report gets the first user the lookup returned. With none, its rows show
+                ' "Unknown User".
+                If tmpUsers.Count > 0 Then rptVisit.User = tmpUsers(0)
                 ' Date visited, badge number and sign-out time come from the selected Visit
                 ' argument. The fetched rows fill only Visits.
                 rptVisit.DateVisited = Visit.DateTimeVisited
@@ -288,11 +289,11 @@ Partial Module modReports
         ' comma-separated.
         Dim EntityGUIDString As String = "('" & Guid.Empty.ToString & "'"
         ' Two calls cover the same user and range. The V2 call returns visit rows and the other
-        ' returns entity-visit rows. Both run before any check, but only Visits decides between
-        ' the report, the no-visits message and the server error message.
+        ' returns entity-visit rows. Both run before any check. Visits decides between the report
+        ' and the no-visits message, and either call returning nothing shows the server error message.
         Visits = GlobalSettings.GetVisitationLogService.GetInmateVisitsByUserV2(GlobalSettings.UserOptions.VisitationLogToken(""), GlobalSettings.UserOptions.CreditCardSiteCode(""), User.UserID, StartDate, EndDate, OnlyActive, WSTokenManager.GetServiceAnswerComponents(Of libLockdown.VisitationLogService.AnswerComponents)(GetCreds))
         EntityVisits = GlobalSettings.GetVisitationLogService.GetInmateVisitsByUser(GlobalSettings.UserOptions.VisitationLogToken(""), GlobalSettings.UserOptions.CreditCardSiteCode(""), User.UserID, StartDate, EndDate, OnlyActive, WSTokenManager.GetServiceAnswerComponents(Of libLockdown.VisitationLogService.AnswerComponents)(GetCreds))
-        If Visits IsNot Nothing Then
+        If Visits IsNot Nothing AndAlso EntityVisits IsNot Nothing Then
             If Visits.Length > 0 Then
                 tmpUsers.DBFind(UserList.DBFindEnum.AllUsers, 0)
                 For Each tmpEntity In EntityVisits
@@ -334,7 +335,7 @@ Partial Module modReports
         Dim EntityGUIDString As String = "('" & Guid.Empty.ToString & "'"
         Visits = GlobalSettings.GetVisitationLogService.GetInmateVisitsByFacilityV2(GlobalSettings.UserOptions.VisitationLogToken(""), GlobalSettings.UserOptions.CreditCardSiteCode(""), StartDate, EndDate, OnlyActive, WSTokenManager.GetServiceAnswerComponents(Of libLockdown.VisitationLogService.AnswerComponents)(GetCreds))
         EntityVisits = GlobalSettings.GetVisitationLogService.GetInmateVisitsByFacility(GlobalSettings.UserOptions.VisitationLogToken(""), GlobalSettings.UserOptions.CreditCardSiteCode(""), StartDate, EndDate, OnlyActive, WSTokenManager.GetServiceAnswerComponents(Of libLockdown.VisitationLogService.AnswerComponents)(GetCreds))
-        If Visits IsNot Nothing Then
+        If Visits IsNot Nothing AndAlso EntityVisits IsNot Nothing Then
             If Visits.Length > 0 Then
                 tmpUsers.DBFind(UserList.DBFindEnum.AllUsers, 0)
                 For Each tmpEntity In EntityVisits
@@ -371,7 +372,7 @@ Partial Module modReports
         Dim EntityGUIDString As String = "('" & Guid.Empty.ToString & "'"
         Visits = GlobalSettings.GetVisitationLogService.GetInmateVisitsByVisitorIDv2(GlobalSettings.UserOptions.VisitationLogToken(""), GlobalSettings.UserOptions.CreditCardSiteCode(""), Visitor.VisitorID, StartDate, EndDate, OnlyActive, WSTokenManager.GetServiceAnswerComponents(Of libLockdown.VisitationLogService.AnswerComponents)(GetCreds))
         EntityVisits = GlobalSettings.GetVisitationLogService.GetInmateVisitsByVisitorID(GlobalSettings.UserOptions.VisitationLogToken(""), GlobalSettings.UserOptions.CreditCardSiteCode(""), Visitor.VisitorID, StartDate, EndDate, OnlyActive, WSTokenManager.GetServiceAnswerComponents(Of libLockdown.VisitationLogService.AnswerComponents)(GetCreds))
-        If Visits IsNot Nothing Then
+        If Visits IsNot Nothing AndAlso EntityVisits IsNot Nothing Then
             If Visits.Length > 0 Then
                 tmpUsers.DBFind(UserList.DBFindEnum.AllUsers, 0)
                 For Each tmpEntity In EntityVisits
