@@ -141,9 +141,8 @@ Partial Module modReports
         Public Function Compare(x As Object, y As Object) As Integer Implements IComparer.Compare
             Dim X1 As rptGroupMoneyReceipt.ReportModel = CType(x, rptGroupMoneyReceipt.ReportModel)
             Dim Y1 As rptGroupMoneyReceipt.ReportModel = CType(y, rptGroupMoneyReceipt.ReportModel)
-            ' CInt of a Boolean gives -1 for True and 0 for False, so this returns -1 only when x
-            ' has the lower ResidentID and 0 in every other case.
-            Return CInt(X1.ResidentID < Y1.ResidentID)
+            ' Returns -1, 1 or 0 as x has the lower, higher or same ResidentID.
+            Return If(X1.ResidentID < Y1.ResidentID, -1, If(X1.ResidentID > Y1.ResidentID, 1, 0))
         End Function
     End Class
     ''' <summary>
