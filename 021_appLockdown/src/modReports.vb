@@ -91,15 +91,17 @@ Partial Module modReports
                     '..time to add into issue card fee, subtract out the value
                     If TransactionTypes.Contains(Transaction.TransactionType.CheckWDraw) Then
                         UD.DBFind(True, TransactionList.DBFindEnum.DenialsForITR, t.OrigTransactionID)
-                        ' Needs the Navigation row for the original transaction to be in ol
-                        ' already. The ascending TransactionID order set before the loop gives
+                        ' Adjusts the Navigation row for the original transaction only when it is
+                        ' in ol already. The ascending TransactionID order set before the loop gives
                         ' that only when the original has the lower ID. The row is read, reduced
                         ' by the void amount and then written back, so the change lands in the
                         ' list.
                         Dim itrValue = ol.FindIndex(Function(ByVal feeTrans As TransactionsByCategoryReportData) feeTrans.TransactionID = t.OrigTransactionID AndAlso feeTrans.ToInmate = TransactionsByCategoryType.FromInmate)
-                        Dim transCategory = ol(itrValue)
-                        transCategory.Amount -= t.WriteAmount
-                        ol(itrValue) = transCategory
+                        If itrValue >= 0 Then
+                            Dim transCategory = ol(itrValue)
+                            transCategory.Amount -= t.WriteAmount
+                            ol(itrValue) = transCategory
+                        End If
                     End If
                 Else
                     '..ignore this if it's a credit
@@ -322,15 +324,20 @@ Partial Module modReports
         debts.DBFind(True, AccountList.DBFindEnum.AllByNumber, AccountList.AccountType.ASSET_RESIDENT_DEBT)
 
         ' Maps each entity to the type of its earliest matching transaction written at or after
-        ' MaxDayDate(EndDate). Hashtable.Add throws if one entity returns two rows with the same
-        ' earliest DateWritten.
+        ' MaxDayDate(EndDate). If one entity returns two rows with the same earliest DateWritten,
+        ' the first row read is kept.
         reader = Globals.GlobalSettings.Database.GetReader("SELECT EntityID, TransactionType FROM Transactions T1, Entities E1 where DateWritten >= '" & modGeneral.MaxDayDate(EndDate) & "' " & _
                                         "and EntityID = PrimaryEntityID and DateWritten = (Select MIN(DateWritten) from Transactions T2 where E1.EntityID = T2.PrimaryEntityID and TransactionType in (12000, 14000, 14001) " & _
                                         "and DateWritten >='" & modGeneral.MaxDayDate(EndDate) & "') and TransactionType in (12000, 12001, 14000, 14001)")
-        While reader.Read
-            transactionsInRange.Add(reader("EntityID"), reader("TransactionType"))
-        End While
-        reader.Close()
+        Try
+            While reader.Read
+                If Not transactionsInRange.ContainsKey(reader("EntityID")) Then
+                    transactionsInRange.Add(reader("EntityID"), reader("TransactionType"))
+                End If
+            End While
+        Finally
+            reader.Close()
+        End Try
         Dim pf As String
         For Each R As libLockdown.FinancialEntity In residentList
             Dim drrd As New ResidentDetailedBalancesData
