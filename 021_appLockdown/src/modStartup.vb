@@ -246,7 +246,7 @@ Module modStartup
                     Next
                     'if GlobalSettings.StationConfig.DefaultSiteID is not a site then use the first active (inactive sites have false login)
                     'sucessful login should never be logged on a machine that the operator is not physically paying attention to.
-                    If lSite Is Nothing Then
+                    If lSite.SiteID <> libLockdown.Globals.GlobalSettings.SiteOptions.DefaultSiteID Then
                         For Each lSite In iSites
                             If lSite.IsActive Then Exit For
                         Next
@@ -349,7 +349,7 @@ Module modStartup
                             Next
                             'if GlobalSettings.StationConfig.DefaultSiteID is not a site then use the first active (inactive sites have false login)
                             'sucessful login should never be logged on a machine that the operator is not physically paying attention to.
-                            If lSite Is Nothing Then
+                            If lSite.SiteID <> libLockdown.Globals.GlobalSettings.SiteOptions.DefaultSiteID Then
                                 For Each lSite In iSites
                                     If lSite.IsActive Then Exit For
                                 Next
@@ -502,7 +502,6 @@ Module modStartup
                 Dim ci As New libLockdown.CommandInterface
 
             Else
-                MsgBox(eErr.GetBaseException().GetType.Name)
 
                 ' The innermost exception's exact type is compared, so derived exception types
                 ' fall through to SYSTEM ERROR.
