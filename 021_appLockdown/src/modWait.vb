@@ -103,8 +103,11 @@ Module modWait
         _WaitMessage = Message
         If ShownOnCallingThread() Then Exit Sub
         Dim t As New Threading.Thread(AddressOf StartWait)
-        ' Unlike the ProgressBarWait overloads, this one does not pause after starting the thread.
+        ' Unlike the ProgressBarWait overloads, this one waits until the wait thread has set the form.
         t.Start()
+        Do While Wait Is Nothing
+            Threading.Thread.Sleep(10)
+        Loop
 
     End Sub
 
@@ -113,7 +116,10 @@ Module modWait
     ''' </summary>
     Public Sub StartWait()
 
-        Wait = New frmWait
+        Dim NewWait As New frmWait
+        ' The handle is created here, on the wait thread, before the form is made visible to CloseWait.
+        Dim WaitHandle As IntPtr = NewWait.Handle
+        Wait = NewWait
 
         Dim DoProgress As Boolean
 
@@ -198,9 +204,13 @@ Module modWait
         Wait.Dispose()
         Wait = Nothing
 
-        ' Only the import, message, indefinite flag and entity are cleared here, along with
+        ' The progress sources, message and indefinite flag are cleared here, along with
         ' stopping the timer.
         _WaitImport = Nothing
+        _GoldenEagleImport = Nothing
+        _LANDAVELImport = Nothing
+        _WaitInvoice = Nothing
+        _TestForm = Nothing
         _WaitMessage = ""
         _WaitIndefinite = False
         _WaitEntity = Nothing
