@@ -6,7 +6,7 @@ Public Class rptAccountDetail
     Private _TransactionEnumerator As TransactionList.TransactionsEnumerator
     Private _tempTransactions As New TransactionList
     Private _TotalAmount As Long
-    Private _GroupAmount As Integer
+    Private _GroupAmount As Long
     Private _SecEntityLast As Integer
     Private _Funds As New FinancialEntityList
     Private _FundEnumerator As FinancialEntityList.EntityEnumerator
