@@ -974,7 +974,7 @@ Public Class rptAccountForfeitures
 
                     ' Each forfeiture's transaction ID list is looked up once and cached, so later
                     ' rows of the same forfeiture reuse it without another DBFind.
-                    If Not _ForfeitureIDTransactions.ContainsKey(_Transaction.Detail.ForfeitureID) Then
+                    If _Transaction.Detail IsNot Nothing AndAlso Not _ForfeitureIDTransactions.ContainsKey(_Transaction.Detail.ForfeitureID) Then
                         'Find all forfeitures involving the bill
                         Dim oforfeiture As New TransactionDetailList
                         oforfeiture.DBFind(True, TransactionDetailList.DBFindEnum.ByForfeitureID, _Transaction.Detail.ForfeitureID)
