@@ -767,12 +767,14 @@ Public Class rptAllInmateVisits
 
                     tString &= _Resident.DisplayNameID
                     tString &= ", Created on " & CStr(_InmateVisit.DateCreated)
-                    tString &= " by " & _Users.Find(_InmateVisit.UserCreated).UserName
+                    Dim tCreator As User = _Users.Find(_InmateVisit.UserCreated)
+                    If tCreator Is Nothing Then tString &= " by Unknown User" Else tString &= " by " & tCreator.UserName
 
                     ' Inactive links also carry when and by whom they were removed.
                     If _InmateVisit.IsActive = False Then
                         tString &= ", Removed on " & CStr(_InmateVisit.DateUpdated)
-                        tString &= " by " & _Users.Find(_InmateVisit.UserUpdated).UserName
+                        Dim tUpdater As User = _Users.Find(_InmateVisit.UserUpdated)
+                        If tUpdater Is Nothing Then tString &= " by Unknown User" Else tString &= " by " & tUpdater.UserName
                     End If
 
                     iCounter += 1
