@@ -814,7 +814,7 @@ Public Class rptAllTRIPDebts
                             iIndex += 1
                         End If
                     Next
-                    _DORHashEnumerator = _DORHash.GetEnumerator()
+                    _DORHashEnumerator = New SortedList(_DORHash).GetEnumerator()
                 Else
                     eArgs.EOF = True
                     _CurrentResident = Nothing
