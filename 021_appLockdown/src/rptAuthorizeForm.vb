@@ -685,7 +685,8 @@ Public Class rptAuthorizeForm
             sName = sName + " " + _Resident.SurName
         End If
         Dim sNewText As String
-        Dim sFacility As String = GlobalSettings.Site.GetPrimaryContact().DisplayName.Trim()
+        Dim sFacility As String = ""
+        If GlobalSettings.Site.GetPrimaryContact() IsNot Nothing Then sFacility = GlobalSettings.Site.GetPrimaryContact().DisplayName.Trim()
         ' The template reads "I, _._, hereby authorize the _._ ...", so splitting on "_" gives
         ' seven pieces whose odd indices are the "." between markers. Pieces 0, 2, 4 and 6 are
         ' kept, and the name and facility take the place of 1, 3 and 5.
@@ -702,9 +703,9 @@ Public Class rptAuthorizeForm
         txtMessage2.Text = sNewText
 
         sNewText = ""
-        ' The resource text for txtMessage3 must hold at least two "_" so that index 2 exists.
+        ' The resource text for txtMessage3 must hold at least four "_" so that index 4 exists.
         Dim theWords3() As String = txtMessage3.Text.Split("_"c)
-        sNewText = theWords3(0) + sFacility + theWords3(2) + sFacility + theWords2(4)
+        sNewText = theWords3(0) + sFacility + theWords3(2) + sFacility + theWords3(4)
         txtMessage3.Text = sNewText
 
         txtFullName.Text = _Contact.DisplayName
@@ -722,14 +723,14 @@ Public Class rptAuthorizeForm
         ' Visibility is set on every footer format, so the user option decides each run.
         If GlobalSettings.UserOptions.ShowSubmitLineOnAuthForms() Then
             ReportFooter.Visible = True
-            Dim sSubmitBlock As String = "Submit completed form to:" + ControlChars.CrLf
-            sSubmitBlock = sSubmitBlock + GlobalSettings.Site.GetPrimaryContact().DisplayName.Trim() + ControlChars.CrLf
-            sSubmitBlock = sSubmitBlock + "Attn: Bookkeeper" + ControlChars.CrLf
-            sSubmitBlock = sSubmitBlock + GlobalSettings.Site.GetPrimaryContact().DisplayMultiLineBusAddr(False, False, False)
-            txtSubmitTo.Text = sSubmitBlock
             If GlobalSettings.Site.GetPrimaryContact() Is Nothing Then
-
                 txtSubmitTo.Visible = False
+            Else
+                Dim sSubmitBlock As String = "Submit completed form to:" + ControlChars.CrLf
+                sSubmitBlock = sSubmitBlock + GlobalSettings.Site.GetPrimaryContact().DisplayName.Trim() + ControlChars.CrLf
+                sSubmitBlock = sSubmitBlock + "Attn: Bookkeeper" + ControlChars.CrLf
+                sSubmitBlock = sSubmitBlock + GlobalSettings.Site.GetPrimaryContact().DisplayMultiLineBusAddr(False, False, False)
+                txtSubmitTo.Text = sSubmitBlock
             End If
         Else
             'hide report footer
