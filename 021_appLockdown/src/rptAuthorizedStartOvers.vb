@@ -780,6 +780,7 @@ Public Class rptAuthorizedStartOvers
         ' The order and page counters restart here so that running the report again does not carry
         ' over old numbers.
         _NumOrders = 0
+        _TotalVerified = 0
         _iPageNumber = 0
         FormatHeader(ReportHeader)
         FormatPageFooter(PageFooter)
