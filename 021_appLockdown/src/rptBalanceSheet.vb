@@ -214,7 +214,7 @@ Partial Public Class rptBalanceSheet
 
       ' Reset on every detail row, so the 2100 suppression below applies only when the last row
       ' before the footer had a zero balance.
-      gfSubAccount.Visible = True
+      gfSubAccount.Visible = _bShowSubAccounts
 
       If Not _Account Is Nothing Then
 
