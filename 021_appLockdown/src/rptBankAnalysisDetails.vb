@@ -167,7 +167,7 @@ Public Class rptBankAnalysisDetails
             Me.lblNumber.Text = _Transaction.TransactionID
         End If
         Me.lblDate.Text = _Transaction.DatePosted.ToString("MM/dd/yyyy")
-        Me.lblTime.Text = _Transaction.DatePosted.ToString("hh:mm:ss")
+        Me.lblTime.Text = _Transaction.DatePosted.ToString("HH:mm:ss")
         ' A PrimaryEntityID of zero or less has no entity and is shown as "CDC".
         If _Transaction.PrimaryEntityID > 0 Then
             Dim oEntity As FinancialEntity = _Entities.Find(_Transaction.PrimaryEntityID)
