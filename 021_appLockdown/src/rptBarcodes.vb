@@ -340,7 +340,7 @@ Public Class rptBarcodes
     Me.Barcode1.Height = 0.8125!
     Me.Barcode1.Left = 0.25!
     Me.Barcode1.Name = "Barcode1"
-    Me.Barcode1.Style = GrapeCity.ActiveReports.SectionReportModel.BarCodeStyle.RM4SCC
+    Me.Barcode1.Style = GrapeCity.ActiveReports.SectionReportModel.BarCodeStyle.Code_39
     Me.Barcode1.Text = "689253151945"
     Me.Barcode1.Top = 0.125!
     Me.Barcode1.Width = 2.6875!

@@ -49,6 +49,7 @@ Namespace GrapeCity.ActiveReports.SectionReportModel
     Public Enum BarCodeStyle
         None
         RM4SCC
+        Code_39
     End Enum
 
     ''' <summary>Base of every report control; positions and sizes are in inches within the section.</summary>
