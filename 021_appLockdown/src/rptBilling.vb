@@ -136,6 +136,9 @@ Public Class rptBilling
 	Private Sub rptTransactions_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.ReportStart
 		' Resetting the counter lets a rerun of the report number its pages from one again.
 		_iPageNumber = 0
+		_TotalBilled = 0
+		_TotalCollected = 0
+		_TotalItems = 0
 
 		FormatHeader(ReportHeader)
 		FormatPageFooter(PageFooter)

@@ -181,6 +181,9 @@ Public Class rptBillingWithComments
     Private Sub rptTransactions_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles Me.ReportStart
         ' Resetting the counter lets a rerun of the report start again at page 1.
         _iPageNumber = 0
+        _TotalBilled = 0
+        _TotalCollected = 0
+        _TotalItems = 0
         FormatHeader(ReportHeader)
         FormatPageFooter(PageFooter)
         FormatPageHeader(PageHeader)
