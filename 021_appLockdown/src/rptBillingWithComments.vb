@@ -228,7 +228,6 @@ Public Class rptBillingWithComments
             Else
                 Detail.BackColor = Color.White
             End If
-            _Shade = Not _Shade
 
             lblReceipt.Text = _Transaction.TransactionID
             lblBillAmount.Text = MoneyFormat(_Transaction.WriteAmount)
@@ -286,6 +285,7 @@ Public Class rptBillingWithComments
                 _TotalBilled += _Transaction.WriteAmount
                 _TotalCollected += _Transaction.ClrAmount
                 _TotalItems += 1
+                _Shade = Not _Shade
             End If
 
         End If
