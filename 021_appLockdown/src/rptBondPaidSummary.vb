@@ -1130,7 +1130,7 @@ Public Class rptBondPaidSummary
                 ' Payments whose bond is not in BondList, or belongs to another agency, are
                 ' skipped when an agency is chosen. Find must return a bond for every
                 ' OrigTransactionID collected above.
-                If _AgencyID = 0 OrElse BondList.Find(CashTransaction.OrigTransactionID).SecEntityID = _AgencyID Then
+                If CashTransaction.OrigTransactionID <> 0 AndAlso (_AgencyID = 0 OrElse BondList.Find(CashTransaction.OrigTransactionID).SecEntityID = _AgencyID) Then
                     '   *****  If there's no parent, then the parent is the bond itself. ******
                     If CashTransaction.ParentTransactionID = 0 Then
                         _CashDetail += CashTransaction.ClrAmount
@@ -1274,19 +1274,19 @@ Public Class rptBondPaidSummary
         lblCreditCardFees.Text = modGeneral.MoneyFormat(ValueObject.CreditFeeDetail)
         lblBondsman.Text = modGeneral.MoneyFormat(ValueObject.BondsmanDetail)
         lblBondCount.Text = ValueObject.BondTotal
-        ' A day with no bonds hides its footer here. The ShowDetails check below then sets
-        ' visibility again.
+        ' A day with no bonds hides its footer here, and the ShowDetails check below keeps it
+        ' hidden.
         If ValueObject.BondTotal = 0 Then
             GroupFooter1.Visible = False
         Else
             GroupFooter1.Visible = True
         End If
         If _ShowDetails Then
-            GroupFooter1.Visible = False
+            GroupFooter1.Visible = ValueObject.BondTotal <> 0
             GroupTotalLine.Visible = True
             lblDate.Visible = False
         Else
-            GroupFooter1.Visible = True
+            GroupFooter1.Visible = ValueObject.BondTotal <> 0
             GroupTotalLine.Visible = False
             lblDate.Visible = True
         End If
