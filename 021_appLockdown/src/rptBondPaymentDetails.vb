@@ -122,7 +122,7 @@ Public Class rptBondPaymentDetails
             End Get
             Set(ByVal Value As libLockdown.TransactionList)
                 Me._OrigTransactions = Value
-                Me._OrigTransactionsEnumerator = Me._BondParents.GetEnumerator
+                Me._OrigTransactionsEnumerator = Me._OrigTransactions.GetEnumerator
                 Me._OrigTransactions.LoadDetailList()
             End Set
         End Property
@@ -298,6 +298,9 @@ Public Class rptBondPaymentDetails
                     ' The paid date shown is this payment's cleared date rather than the bond
                     ' transaction's.
                     Me.lblDatePaid.Text = getBondsmanPayments.DateCleared.ToShortDateString
+                Else
+                    txtAmount.Text = String.Empty
+                    txtCauseNumber.Text = String.Empty
                 End If
 
             End If
