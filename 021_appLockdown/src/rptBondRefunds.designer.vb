@@ -383,7 +383,7 @@ Partial Public Class rptBondRefunds
         Me.txtComment.Name = "txtComment"
         Me.txtComment.Text = "Comment"
         Me.txtComment.Top = 0!
-        Me.txtComment.Width = 3.6875!
+        Me.txtComment.Width = 2.6875!
         '
         'lblDate
         '
