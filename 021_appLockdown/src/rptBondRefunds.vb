@@ -106,6 +106,7 @@ Public Class rptBondRefunds
         _sSubTitle &= "Bond Amount: " & MoneyFormat(_Bond.WriteAmount)
         ' Reset so numbering starts at 1 on every run.
         _iPageNumber = 0
+        _TotalAmount = 0
         FormatHeader(ReportHeader)
         FormatPageFooter(PageFooter)
         FormatPageHeader(PageHeader)
