@@ -73,6 +73,7 @@ Partial Public Class rptBondSheet
     Private Sub rptTransactions_ReportStart(sender As Object, e As EventArgs) Handles MyBase.ReportStart
         ' This resets the count so page numbers start at 1 on each run.
         Me._iPageNumber = 0
+        Me._TotalAmount = 0
     End Sub
 
     Private Sub PageHeader_Format(sender As System.Object, e As System.EventArgs) Handles PageHeader.Format
