@@ -140,6 +140,8 @@ Partial Public Class rptBondSweep
     Private Sub rptTransactions_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.ReportStart
         ' The counter is reset so a second run numbers pages from 1 again.
         _iPageNumber = 0
+        _TotalAmount = 0
+        _TransactionEnumerator = _Transactions.GetEnumerator
 
         If GlobalSettings.UserOptions.EnableSelfBondAgencyOptions("") = True Then
             lblCauseNumberHDR.Text = "Charge: "
@@ -215,9 +217,9 @@ Partial Public Class rptBondSweep
 
             lblCaseNumber.Text = tempDetail.CaseNumber
 
-            ' A court date that renders as 1/1/1900 midnight counts as no date, and the field
+            ' A court date of 1/1/1900 midnight counts as no date, and the field
             ' stays blank.
-            If tempDetail.CourtDateTime.ToString <> "1/1/1900 12:00:00 AM" Then
+            If tempDetail.CourtDateTime <> New DateTime(1900, 1, 1) Then
                 lblCourtDate.Text = tempDetail.CourtDateTime.ToString("M/d/yyyy h:mm tt")
             End If
 
