@@ -99,6 +99,8 @@ Public Class rptBondsmanTotals
     Private Sub rptTransactions_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         ' Restarts page numbering if the report is run again.
         _iPageNumber = 0
+        _CashTotal = 0
+        _BondsTotal = 0
     End Sub
 
 
