@@ -213,7 +213,7 @@ Public Class rptCashDisbursementsPRITANIX
 
             ' Narrows _Transactions to the rest of this transaction's day. The upper bound is the
             ' day's last instant, formatted to milliseconds so late entries are kept.
-            _Transactions.ActivateFilter("DatePosted >= '" & _Transaction.DatePosted & "' AND DatePosted <= '" & MaxDayDate(_Transaction.DatePosted).ToString("MM/dd/yyyy HH:mm:ss.fff") & "'", "DatePosted ASC", DataViewRowState.CurrentRows)
+            _Transactions.ActivateFilter("DatePosted >= #" & _Transaction.DatePosted.ToString("MM/dd/yyyy HH:mm:ss.fff", System.Globalization.CultureInfo.InvariantCulture) & "# AND DatePosted <= #" & MaxDayDate(_Transaction.DatePosted).ToString("MM/dd/yyyy HH:mm:ss.fff", System.Globalization.CultureInfo.InvariantCulture) & "#", "DatePosted ASC", DataViewRowState.CurrentRows)
             iTransListRecInc = _Transactions.Count
             ' Skips the enumerator past the day's remaining transactions. For example, 4 matching
             ' rows means 3 extra MoveNext calls, so the next day begins on the following fetch.
