@@ -202,8 +202,8 @@ Partial Public Class rptCashDrawer
         Me.lblTotalOther.Text = MoneyFormat(Me._TotalOther)
         Me.lblTotalAmountSimple.Text = MoneyFormat(Me._TotalAmount)
 
-        ' Only the money totals are cleared here, so the next group footer shows its own amounts.
-        ' Bill, coin and item counts are not touched in this method.
+        ' The money totals are cleared here, so the next group footer shows its own amounts.
+        ' Bill, coin and item counts are cleared at the end of this method, after they are shown.
         Me._TotalAmount = 0
         Me._TotalCash = 0
         Me._TotalChecks = 0
@@ -272,6 +272,26 @@ Partial Public Class rptCashDrawer
 
         Me.lblTotalCashDetail.Text = MoneyFormat((Me._TotalCashDetail))
         Me.lblTotalCoinDetail.Text = MoneyFormat((Me._TotalCoinDetail))
+
+        Me._Total1 = 0
+        Me._Total2 = 0
+        Me._Total5 = 0
+        Me._Total10 = 0
+        Me._Total20 = 0
+        Me._Total50 = 0
+        Me._Total100 = 0
+        Me._TotalCashDetail = 0
+        Me._Total1Coin = 0
+        Me._Total5Coin = 0
+        Me._Total10Coin = 0
+        Me._Total25Coin = 0
+        Me._Total50Coin = 0
+        Me._Total100Coin = 0
+        Me._TotalCoinDetail = 0
+        Me._CashItems = 0
+        Me._CheckItems = 0
+        Me._MoneyOrderItems = 0
+        Me._OtherItems = 0
 
         ' The flag is cleared after one footer is formatted, so it affects only the footer
         ' formatted while it was set. The controls it hid keep Visible False, because nothing here
