@@ -88,7 +88,7 @@ Partial Public Class rptCashDrawer
             Return _DisplayWriteAmount
         End Get
         Set(value As Boolean)
-            _DisplayWriteAmount = False
+            _DisplayWriteAmount = value
         End Set
     End Property
     Public Property IsDOCMoneyReceipt() As Boolean
@@ -141,6 +141,7 @@ Partial Public Class rptCashDrawer
             Return _SimpleTotal
         End Get
         Set(value As Boolean)
+            _SimpleTotal = value
             ' Only visibility changes here. The row positions stay as they are, including any
             ' shift already applied by PettyCashStartDate.
             If value Then
