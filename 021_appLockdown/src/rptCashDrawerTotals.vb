@@ -112,6 +112,8 @@ Public Class rptCashDrawerTotals
     Private Sub rptTransactions_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
         ' Restarts page numbering when the report runs again.
         _iPageNumber = 0
+        _iIndex = -1
+        _TotalReceived = 0
     End Sub
 
     Private Sub PageHeader_Format(sender As Object, e As EventArgs) Handles PageHeader.Format
