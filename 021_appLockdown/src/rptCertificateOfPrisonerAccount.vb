@@ -694,16 +694,16 @@ Public Class rptCertificateOfPrisonerAccount
 				Dim sDuration As String = NumberToWord(CStr(Duration)) & " (" & Duration & ")"
 				' A shorter history prints the actual month count. Otherwise a blank "__" is left
 				' to fill in by hand.
-				If months < Duration Then
-					txtEditableSentence.Text = String.Format("his/her prisoner trust account. I certify that during the last {0} months (or {1} month(s) if the then prisoner has been confined less than {2} months) that the prisoner's", sDuration, months, Duration)
+				If decMonths < Duration Then
+					txtEditableSentence.Text = String.Format("his/her prisoner trust account. I certify that during the last {0} months (or {1} month(s) if the then prisoner has been confined less than {2} months) that the prisoner's", sDuration, decMonths, Duration)
 				Else
 					txtEditableSentence.Text = String.Format("his/her prisoner trust account. I certify that during the last {0} months (or {1} month(s) if the then prisoner has been confined less than {2} months) that the prisoner's", sDuration, "__", Duration)
 				End If
 				Dim AvgMD As Long = Deposits.AvgClrAmount
 				Dim ADB As Long = Account.GetAverageDailyBalance(StartDate, EndDate.Date)
-				' The Integer division yields a Double, and assigning it to Long rounds it. For
-				' example, 1000 / 6 = 166.67 stores 167.
-				Dim AMD As Long = GetTotalDeposits(Deposits) / months
+				' The division yields a Double, and assigning it to Long rounds it. For example,
+				' 1000 / 6 = 166.67 stores 167. A history shorter than one month is divided by one.
+				Dim AMD As Long = GetTotalDeposits(Deposits) / Math.Max(decMonths, 1)
 
 				txtResidentName.Text = .Name
 				txtAvgMonthlyBalance.Text = MoneyFormat(ADB)
@@ -905,7 +905,7 @@ Public Class rptCertificateOfPrisonerAccount
 						ResultNumber = SmallNumbers(Val(tempstring))
 					ElseIf (Val(tempstring) > 0) Then
 						ResultNumber = SmallNumbers(Val(tempstring(0)) * 10)
-						ResultNumber = ResultNumber + SmallNumbers(Val(tempstring(1)))
+						If Val(tempstring(1)) <> 0 Then ResultNumber = ResultNumber + SmallNumbers(Val(tempstring(1)))
 					End If
 					x -= 1
 				End If
@@ -925,7 +925,7 @@ Public Class rptCertificateOfPrisonerAccount
 				ResultNumber = SmallNumbers(Val(StringHolder))
 			ElseIf (Val(StringHolder) > 0) Then
 				ResultNumber = SmallNumbers(Val(StringHolder(0)) * 10)
-				ResultNumber = ResultNumber + SmallNumbers(Val(StringHolder(1)))
+				If Val(StringHolder(1)) <> 0 Then ResultNumber = ResultNumber + SmallNumbers(Val(StringHolder(1)))
 			End If
 		End If
 		If ResultNumber = "" Then ResultNumber = "Zero "
