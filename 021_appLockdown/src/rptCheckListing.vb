@@ -687,6 +687,7 @@ Public Class rptCheckListing
     Private Sub rptResidents_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
         _CheckCount = 0
         _TotalAmount = 0
+        _iPageNumber = 0
     End Sub
 
     Private Sub PageHeader_Format(sender As Object, e As EventArgs) Handles PageHeader.Format
