@@ -835,6 +835,8 @@ Public Class rptCheckPrint
                 ' amount labels, so this must follow the positioning loop.
                 picResident1.Location = New PointF(6, lblAmount1.Location.Y)
                 picResident2.Location = New PointF(6, lblAmount3.Location.Y)
+                picResident1.Image = Nothing
+                picResident2.Image = Nothing
                 Dim RES As New FinancialEntityList
                 RES.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, _Transaction.PrimaryEntityID)
                 Try
@@ -928,8 +930,8 @@ Public Class rptCheckPrint
                         'Second, the transaction that refunded the Sheriff's Bond must be identified
                         Dim rt As New TransactionList
                         rt.DBFind(True, TransactionList.DBFindEnum.ChildTransactions, st.TransactionID)
-                        Dim rt2 As Transaction = rt.Item(0)
                         If rt.Count = 1 Then
+                            Dim rt2 As Transaction = rt.Item(0)
                             ' With no parent on that transaction, the home addresses of the
                             ' deposit's own entity are used; otherwise the DepositorAddress from
                             ' its parent's detail.
@@ -998,7 +1000,7 @@ Public Class rptCheckPrint
             txtMemo2.Size = New SizeF(txtMemo2.Size.Width, Globals.GlobalSettings.UserOptions.CheckMemoHeight)
             txtMemo3.Size = New SizeF(txtMemo3.Size.Width, Globals.GlobalSettings.UserOptions.CheckMemoHeight)
             If Globals.GlobalSettings.UserOptions.PrintCheckNumber Then
-                lblCheckNumber1.Text &= _Transaction.CheckNumber
+                lblCheckNumber1.Text = "Check #" & _Transaction.CheckNumber
                 lblCheckNumber1.Visible = True
             End If
             If Globals.GlobalSettings.UserOptions.PrintOptions.PrintMicrOnChecks Then
