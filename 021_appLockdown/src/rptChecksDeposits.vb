@@ -61,6 +61,7 @@ Public Class rptChecksDeposits
             ' _Residents is rebuilt on every assignment, so the row lookups only see residents
             ' from the current list.
             _Residents = New FinancialEntityList
+            sbEntityIDList = New System.Text.StringBuilder
 
             For Each theTransaction In value
                 If Not ResidentIDs.Contains(theTransaction.PrimaryEntityID) Then
@@ -209,6 +210,8 @@ Public Class rptChecksDeposits
         Else
             lblDate.Text = _Transaction.DateVoided.ToShortDateString
         End If
+
+        txtVoidedComment.Text = ""
 
         'Retrieve Name, Amount and Corresponding ID
         Select Case _Transaction.Type
