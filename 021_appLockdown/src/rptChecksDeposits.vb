@@ -261,6 +261,7 @@ Public Class rptChecksDeposits
                 _tempTransactions.DBFind(True, TransactionList.DBFindEnum.TransactionByID, _Transaction.OrigTransactionID)
                 If _tempTransactions.Count < 1 Then
                     txtComment.Text = "UNKNOWN VOIDED CHECK"
+                    lblNumber.Text = ""
                 Else
                     With _tempTransactions.Item(0)
                         txtComment.Text = .PayableTo

@@ -202,6 +202,8 @@ Public Class rptChecksRegister
 					multiplier = 1
 					If _tempTransactions.Count < 1 Then
 						txtComment.Text = "UNKNOWN VOIDED CHECK"
+						txtFrom.Visible = False
+						lblNumber.Text = ""
 					Else
                         With _tempTransactions.Item(0)
                             txtComment.Text = .PayableTo
