@@ -1195,19 +1195,19 @@ Public Class rptCollections
                             _TotalCollected += _Transaction.DisplayAdjustAmount(_Entity) * 100
                             _DailyTotal += _Transaction.DisplayAdjustAmount(_Entity) * 100
                         End If
+                    End If
 
-                        _CurrentDay = _Transaction.DatePosted.ToShortDateString
-                        If _TransIndex + 1 <> _TransCount Then 'Not the last transaction
-                            _NextDay = _Transactions(_TransIndex + 1).DatePosted.ToShortDateString
-                            If _NextDay <> _CurrentDay Then
-                                ' The index is advanced before leaving the loop, so the next fetch
-                                ' starts on the first row of the new day.
-                                _TransIndex += 1
-                                Exit Do
-                            End If
-                        Else
-                            'leave it alone, this is the last transaction
+                    _CurrentDay = _Transaction.DatePosted.ToShortDateString
+                    If _TransIndex + 1 <> _TransCount Then 'Not the last transaction
+                        _NextDay = _Transactions(_TransIndex + 1).DatePosted.ToShortDateString
+                        If _NextDay <> _CurrentDay Then
+                            ' The index is advanced before leaving the loop, so the next fetch
+                            ' starts on the first row of the new day.
+                            _TransIndex += 1
+                            Exit Do
                         End If
+                    Else
+                        'leave it alone, this is the last transaction
                     End If
 
                     _TransIndex += 1
