@@ -79,6 +79,8 @@ Public Class rptCollectionsSummary
 
     Private Sub rptTransactions_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
         _iPageNumber = 0
+        _ReportTotal = 0
+        _TotalResidents = 0
 
         FormatHeader(ReportHeader)
         FormatPageFooter(Me.PageFooter)
