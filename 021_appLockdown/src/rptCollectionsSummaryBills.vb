@@ -130,17 +130,17 @@ Public Class rptCollectionsSummaryBills
                 TransHashID = 0
                 TransCount = 0
                 For Each trans In _Transactions
-                    If transHash.ContainsKey(trans.OrigTransactionID) = False Then
-                        ' One table holds three key kinds. The index maps to the bill ID, the bill
-                        ' ID maps to its running amount, and the index concatenated with the ID
-                        ' maps to the comment. For example, 0 → 500, 500 → -50 and "0500" →
-                        ' comment.
-                        transHash.Add(TransHashID, trans.OrigTransactionID)
-                        transHash.Add(trans.OrigTransactionID, trans.AdjustAmount(_Resident))
-                        transHash.Add(TransHashID & trans.OrigTransactionID, trans.CommentOrig)
+                    If transHash.ContainsKey("B" & trans.OrigTransactionID) = False Then
+                        ' One table holds three key kinds, each with its own prefix. "I" plus the
+                        ' index maps to the bill ID, "B" plus the bill ID maps to its running
+                        ' amount, and "C" plus the index maps to the comment. For example,
+                        ' "I0" → 500, "B500" → -50 and "C0" → comment.
+                        transHash.Add("I" & TransHashID, trans.OrigTransactionID)
+                        transHash.Add("B" & trans.OrigTransactionID, trans.AdjustAmount(_Resident))
+                        transHash.Add("C" & TransHashID, trans.CommentOrig)
                         TransHashID += 1
                     Else
-                        tmpObj = trans.OrigTransactionID
+                        tmpObj = "B" & trans.OrigTransactionID
                         transHash(tmpObj) = transHash(tmpObj) + trans.AdjustAmount(_Resident)
                     End If
                 Next
@@ -153,10 +153,10 @@ Public Class rptCollectionsSummaryBills
                 daysPerMonth = 0
 
                 While TransCount < TransHashID
-                    BillTransactionID = transHash(TransCount)
+                    BillTransactionID = transHash("I" & TransCount)
                     ' An amount of -50 prints as 50.
-                    BillAmount = transHash(transHash(TransCount)) * -1
-                    BillComment = transHash(TransCount & transHash(TransCount))
+                    BillAmount = transHash("B" & transHash("I" & TransCount)) * -1
+                    BillComment = transHash("C" & TransCount)
                     TransCount += 1
                     txtBillTrans.Text &= BillTransactionID & vbCrLf
                     txtBillComment.Text &= BillComment & vbCrLf
