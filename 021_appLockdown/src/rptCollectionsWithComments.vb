@@ -1052,6 +1052,12 @@ Public Class rptCollectionsWithComments
 
     Private Sub rptTransactions_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         _iPageNumber = 0
+        _TransIndex = 0
+        _TotalCollected = 0
+        _DailyTotal = 0
+        _TotalItems = 0
+        _ShadeCounter = 0
+        _FundTotalsHash.Clear()
         ' format headers and footers on report
         FormatHeader(Me.ReportHeader)
         FormatPageFooter(Me.PageFooter)
@@ -1117,7 +1123,7 @@ Public Class rptCollectionsWithComments
 
         ' Handle Daily Subtotal needs
         lblUserHDR.Visible = Not _bDailySubtotals
-        lblMainHDR.Visible = Not _bDailySubtotals
+        lblMainHDR.Visible = Not _bDailySubtotals AndAlso (_Entities Is Nothing OrElse _Entities.Count = 0)
         Label8.Visible = Not _bDailySubtotals
         If _bDailySubtotals Then
             Label13.Left = lblReceiptHDR.Left
@@ -1125,7 +1131,7 @@ Public Class rptCollectionsWithComments
         Label13.Visible = True
         lblCollectHDR.Visible = True
         Label17.Visible = Not _bDailySubtotals
-        lblReceiptHDR.Visible = Not _bDailySubtotals
+        lblReceiptHDR.Visible = Not _bDailySubtotals AndAlso (_Entities Is Nothing OrElse _Entities.Count = 0)
         Label19.Visible = Not _bDailySubtotals
         lblSSNHead.Visible = Not _bDailySubtotals
 
@@ -1232,10 +1238,10 @@ Public Class rptCollectionsWithComments
                         End If
                         If Globals.GlobalSettings.UserOptions.ShowLocationCollectionReport Then
                             Me.lblSSN.Text = oResidentEntity.Location1
+                            Me.lblSSN.Visible = True
                         Else
                             Me.lblSSN.Text = oResidentEntity.SocialSecurityID
                         End If
-                        Me.lblSSN.Visible = True
                     Else
                         Me.lblID.Text = ""
                         Me.lblSSN.Text = ""
@@ -1378,21 +1384,20 @@ Public Class rptCollectionsWithComments
                             _TotalCollected += CLng(CDbl(_Transaction.DisplayAdjustAmount(_Entity)) * 100)
                             _DailyTotal += CLng(_Transaction.DisplayAdjustAmount(_Entity) * 100)
                         End If
+                    End If
 
-                        _CurrentDay = _Transaction.DatePosted.ToShortDateString
-                        ' A day ends when the next row's short date differs from this one's. The
-                        ' index is moved past the current row before Exit Do because the increment
-                        ' at the bottom of the loop is skipped. On the last row no look-ahead is
-                        ' done, and the loop ends when _TransIndex reaches _TransCount.
-                        If _TransIndex + 1 <> _TransCount Then
-                            _NextDay = _Transactions.Item(_TransIndex + 1).DatePosted.ToShortDateString
-                            If _NextDay <> _CurrentDay Then
-                                _TransIndex += 1
-                                Exit Do
-                            End If
-                        Else
+                    _CurrentDay = _Transaction.DatePosted.ToShortDateString
+                    ' A day ends when the next row's short date differs from this one's. The
+                    ' index is moved past the current row before Exit Do because the increment
+                    ' at the bottom of the loop is skipped. On the last row no look-ahead is
+                    ' done, and the loop ends when _TransIndex reaches _TransCount.
+                    If _TransIndex + 1 <> _TransCount Then
+                        _NextDay = _Transactions.Item(_TransIndex + 1).DatePosted.ToShortDateString
+                        If _NextDay <> _CurrentDay Then
+                            _TransIndex += 1
+                            Exit Do
                         End If
-
+                    Else
                     End If
 
                     _TransIndex += 1
