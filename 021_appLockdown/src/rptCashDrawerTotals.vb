@@ -112,6 +112,7 @@ Public Class rptCashDrawerTotals
     Private Sub rptTransactions_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
         ' Restarts page numbering when the report runs again.
         _iPageNumber = 0
+        lblTitlePerPage.Visible = False
         _iIndex = -1
         _TotalReceived = 0
     End Sub

@@ -48,6 +48,7 @@ Public Class rptCashProof
 	Private Sub rptTransactions_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles Me.ReportStart
 		' Reset so a rerun of the report counts pages from 1 again.
 		_iPageNumber = 0
+		lblTitlePerPage.Visible = False
 		_bFirstPass = False
 
 		Call FormatHeader(Me.ReportHeader)

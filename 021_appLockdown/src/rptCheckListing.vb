@@ -688,6 +688,7 @@ Public Class rptCheckListing
         _CheckCount = 0
         _TotalAmount = 0
         _iPageNumber = 0
+        lblTitlePerPage.Visible = False
     End Sub
 
     Private Sub PageHeader_Format(sender As Object, e As EventArgs) Handles PageHeader.Format

@@ -833,6 +833,7 @@ Public Class rptCheckRegisterPRITANIX
     Private Sub CheckReg_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         ' Reset here because the page footer counts pages on every run.
         _iPageNumber = 0
+        lblTitlePerPage.Visible = False
         _DailySubTotal = 0
         _GrandTotal = 0
         FormatHeader(ReportHeader)

@@ -153,6 +153,7 @@ Public Class rptChecksDeposits
     Private Sub rptTransactions_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         Dim TransactionIDList As String
         _iPageNumber = 0
+        lblTitlePerPage.Visible = False
         _TotalAmount = 0
 
         FormatHeader(ReportHeader)

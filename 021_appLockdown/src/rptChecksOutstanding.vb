@@ -185,6 +185,7 @@ Public Class rptChecksOutstanding
     Private Sub rptTransactions_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         'Initialized the page number
         _iPageNumber = 0
+        lblTitlePerPage.Visible = False
         _TotalAmount = 0
 
         ' Establish the shape and lines bacground colors

@@ -79,6 +79,7 @@ Public Class rptCollectionsSummary
 
     Private Sub rptTransactions_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
         _iPageNumber = 0
+        lblTitlePerPage.Visible = False
         _ReportTotal = 0
         _TotalResidents = 0
 

@@ -1052,6 +1052,7 @@ Public Class rptCollectionsWithComments
 
     Private Sub rptTransactions_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         _iPageNumber = 0
+        lblTitlePerPage.Visible = False
         _TransIndex = 0
         _TotalCollected = 0
         _DailyTotal = 0

@@ -651,6 +651,8 @@ Public Class rptCommissaryTotals
 
         ' Reset on every run so page numbers and the first-page header test start over.
         _iPageNumber = 0
+        _GrandTotal = 0
+        lblTitlePerPage.Visible = False
         FormatHeader(Me.ReportHeader) 'Formats the header with the letterhead
         FormatPageFooter(Me.PageFooter)
 
@@ -714,8 +716,8 @@ Public Class rptCommissaryTotals
             ' the same value or the printed rows will not add up to the total.
             lblBalance.Text = MoneyFormat(_Entity.GetPrimaryAccountBalance(_Entity.PrimaryBankAccountID))
 
-            ' The total grows each time a detail row is formatted. Nothing in this class resets
-            ' it, so it matches the listed balances only for a single run.
+            ' The total grows each time a detail row is formatted. It is reset at report start,
+            ' so it matches the listed balances of each run.
             _GrandTotal += _Entity.GetPrimaryAccountBalance(_Entity.PrimaryBankAccountID)
         End If
     End Sub
