@@ -641,6 +641,8 @@ Public Class rptCommissionTotals
         ' Page numbering restarts at zero for each run. PageHeader_Format relies on zero to mean
         ' the first page.
         _iPageNumber = 0
+        lblTitlePerPage.Visible = False
+        _TotalAmount = 0
         FormatHeader(ReportHeader)
         FormatPageFooter(PageFooter)
         FormatPageHeader(PageHeader)
