@@ -1020,6 +1020,10 @@ Public Class rptCommissionTransferDetails
 
         ' This resets page numbering, so a re-run starts at page 1 again.
         _iPageNumber = 0
+        lblTitlePerPage.Visible = False
+        If _Products IsNot Nothing Then
+            _ProductEnumerator = _Products.GetLockedEnumerator
+        End If
         FormatHeader(Me.ReportHeader)
         FormatPageFooter(Me.PageFooter)
         FormatPageHeader(Me.PageHeader)
