@@ -97,7 +97,7 @@ Public Class rptCurrentChecksOutstanding
             ' number, then by date posted, then by reissue number, so reissues of one check print
             ' next to each other.
             Me._Transactions.ActivateFilter("(IsVoided = 0 And IsCleared = 0) AND TransactionType = 2000", "CheckNumber ASC, DatePosted ASC, ReissueNumber ASC", System.Data.DataViewRowState.CurrentRows)
-            ' FetchData reads this enumerator and it is assigned only here, so Transactions must
+            ' FetchData reads this enumerator and it is first assigned here, so Transactions must
             ' be set before the report runs.
             Me._TransactionEnumerator = CType(Me._Transactions.GetEnumerator, TransactionList.TransactionsEnumerator)
 
@@ -150,6 +150,12 @@ Public Class rptCurrentChecksOutstanding
 
         ' Resets the count so the page header logic treats the first page of each run as page one.
         _iPageNumber = 0
+        lblTitlePerPage.Visible = False
+        ' Each run starts with an empty total and reads the rows from the beginning again.
+        _TotalAmount = 0
+        If _TransactionEnumerator IsNot Nothing Then
+            _TransactionEnumerator = CType(_Transactions.GetEnumerator, TransactionList.TransactionsEnumerator)
+        End If
 
         modReports.FormatHeader(ReportHeader)
         modReports.FormatPageFooter(PageFooter)
