@@ -112,6 +112,8 @@ Public Class rptCurrentChecksOutstandingWithContactInfo
    Private Sub rptTransactions_ReportStart(sender As Object, e As EventArgs) Handles MyBase.ReportStart
       ' Reset so that running the same report again numbers pages from 1.
       _iPageNumber = 0
+      lblTitlePerPage.Visible = False
+      _TotalAmount = 0
       FormatHeader(ReportHeader)
       FormatPageFooter(PageFooter)
       FormatPageHeader(PageHeader)
