@@ -68,7 +68,7 @@ Module xmlIO
         ' carries.
         For Each pin In bOrig.GetType.GetProperties
             If Not IsNothing(pin.GetValue(bOrig, Nothing)) Then
-                If pin.GetValue(bOrig, Nothing) <> importer.GetType().GetProperty(pin.Name).GetValue(importer, Nothing) Then
+                If Not Object.Equals(pin.GetValue(bOrig, Nothing), importer.GetType().GetProperty(pin.Name).GetValue(importer, Nothing)) Then
                     importer.GetType().GetProperty(pin.Name).SetValue(importer, pin.GetValue(bOrig, Nothing), Nothing)
                 End If
             End If
@@ -80,9 +80,9 @@ Module xmlIO
     Public Sub export(Of T As TFXMLIO)(ByRef Exporter As T)
         Exporter.BeforeExport()
         Dim x As New XmlSerializer(GetType(T))
-        Dim sw As New StreamWriter(Exporter.FileName)
-        x.Serialize(sw, Exporter)
-        sw.Close()
+        Using sw As New StreamWriter(Exporter.FileName)
+            x.Serialize(sw, Exporter)
+        End Using
         Exporter.AfterExport()
     End Sub
 End Module
