@@ -411,20 +411,19 @@ Partial Public Class Form1
                                     ' end of this case and shown as "There was a problem
                                     ' exporting".
                                     If (GlobalSettings.UserOptions.LastTRIPExport <= GlobalSettings.UserOptions.LastTRIPImport OrElse GlobalSettings.UserOptions.LastTRIPImport = DefaultDate) Then
+                                        Dim dtTRIPExportTime As DateTime = DateTime.Now
                                         ' The string is converted to a Date for this comparison. A
                                         ' LastTRIPExport at or before that day counts as "never
                                         ' exported", and the export then covers the last 8 days up
                                         ' to now instead of the span since the previous export.
                                         If (GlobalSettings.UserOptions.LastTRIPExport > "1/1/1900") Then
-                                            debtcollection.DBFind(False, TransactionList.DBFindEnum.DebtsByDateRange, 0, GlobalSettings.UserOptions.LastTRIPExport, DateTime.Now)
-                                            ' The new export time is written here, before the file
+                                            debtcollection.DBFind(False, TransactionList.DBFindEnum.DebtsByDateRange, 0, GlobalSettings.UserOptions.LastTRIPExport, dtTRIPExportTime)
+                                            ' The new export time is written after the file
                                             ' is produced. The next export's window therefore
-                                            ' starts from this moment, and the gate above stays
+                                            ' starts where this window ended, and the gate above stays
                                             ' closed until an import moves LastTRIPImport past it.
-                                            GlobalSettings.UserOptions.LastTRIPExport = DateTime.Now
                                         Else
-                                            debtcollection.DBFind(False, TransactionList.DBFindEnum.DebtsByDateRange, 0, DateTime.Now.AddDays(-8), DateTime.Now)
-                                            GlobalSettings.UserOptions.LastTRIPExport = DateTime.Now
+                                            debtcollection.DBFind(False, TransactionList.DBFindEnum.DebtsByDateRange, 0, dtTRIPExportTime.AddDays(-8), dtTRIPExportTime)
                                         End If
 
                                         debtcollection.DBFind(False, TransactionList.DBFindEnum.DebtsNoTransfer)
@@ -433,6 +432,7 @@ Partial Public Class Form1
                                         End If
                                         objFileIO.FileName = IO.Path.Combine(GlobalSettings.UserOptions.DebtExportFolder, "TRIPDebtExport.txt")
                                         CType(objFileIO, TRIPXMLDebtIO).Export(debtcollection)
+                                        GlobalSettings.UserOptions.LastTRIPExport = dtTRIPExportTime
                                     Else
                                         Throw New Exception("You have not recieved an import since your last export")
                                     End If
@@ -737,13 +737,17 @@ Partial Public Class Form1
 
                 Case "Generic Excel Import"
                     Dim wait As New frmWait
-                    Dim krni As New GenericExcelImport
-                    wait.Message = "Import in Progress"
-                    wait.Show()
-                    wait.Refresh()
-                    krni.FileName = ClientImportDialog(GlobalSettings.StationConfig.SharedFolder, Path.Combine(GlobalSettings.StationConfig.SharedFolder, "Residents.xls"))
-                    krni.Import()
-                    wait.Close()
+                    Try
+                        Dim krni As New GenericExcelImport
+                        wait.Message = "Import in Progress"
+                        wait.Show()
+                        wait.Refresh()
+                        krni.FileName = ClientImportDialog(GlobalSettings.StationConfig.SharedFolder, Path.Combine(GlobalSettings.StationConfig.SharedFolder, "Residents.xls"))
+                        krni.Import()
+                    Finally
+                        wait.Close()
+                        wait.Dispose()
+                    End Try
 
                 Case "Reprint Receipt"
                     Dim strNumber As String
@@ -1135,7 +1139,7 @@ Partial Public Class Form1
                             If (GlobalSettings.Facilities.Count < 2) Then
                                 _TFVendingMachineIO.FileName = ClientImportDialog(GlobalSettings.StationConfig.SiteFolder, Path.Combine(GlobalSettings.StationConfig.SiteFolder, "VendingMachines.csv"))
                             Else
-                                _TFVendingMachineIO.FileName = ClientImportDialog(GlobalSettings.StationConfig.SiteFolder, Path.Combine(GlobalSettings.UserOptions.ACHImportFolder, "VendingMachines.csv"))
+                                _TFVendingMachineIO.FileName = ClientImportDialog(GlobalSettings.UserOptions.ACHImportFolder, Path.Combine(GlobalSettings.UserOptions.ACHImportFolder, "VendingMachines.csv"))
                             End If
 
                             ' The vending-machine file is optional in the same way, and
@@ -1431,6 +1435,7 @@ Partial Public Class Form1
                             MsgBox("The orders were successfully generated!.")
                         End If
                     Catch ex As Exception
+                        MsgBox(ex.Message)
                     End Try
                 Case "Create Scan Test File"
                     Try
@@ -1800,10 +1805,11 @@ Partial Public Class Form1
                         End If
 
                         ' The file is named ICSAgencyID_inmate_yyyyMMddHHmmss.xml.
-                        ics.FileName = Path.Combine(Path.Combine(GlobalSettings.UserOptions.ICSKioskInterfacePath, "Residents"), GlobalSettings.UserOptions.ICSAgencyID & "_inmate_" & DateTime.Now.ToString("yyyyMMddHHmmss") & ".xml")
+                        Dim strICSStamp As String = DateTime.Now.ToString("yyyyMMddHHmmss")
+                        ics.FileName = Path.Combine(Path.Combine(GlobalSettings.UserOptions.ICSKioskInterfacePath, "Residents"), GlobalSettings.UserOptions.ICSAgencyID & "_inmate_" & strICSStamp & ".xml")
                         ' The shared name uses the literal "[ICSKioskInterfacePath]" token in
                         ' place of the real folder.
-                        ics.SharedDocumentFileName = Path.Combine(Path.Combine("[ICSKioskInterfacePath]", "Residents"), GlobalSettings.UserOptions.ICSAgencyID & "_inmate_" & DateTime.Now.ToString("yyyyMMddHHmmss") & ".xml")
+                        ics.SharedDocumentFileName = Path.Combine(Path.Combine("[ICSKioskInterfacePath]", "Residents"), GlobalSettings.UserOptions.ICSAgencyID & "_inmate_" & strICSStamp & ".xml")
                         resList.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident)
                         ics.Residents = resList
                         ics.Export()
