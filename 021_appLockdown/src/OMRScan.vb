@@ -299,7 +299,7 @@ Public Class OMRScan
         Try
             RaiseEvent SessionStart()
             SheetNumber = 1
-            Dim fs As New FileStream(InputFile, FileMode.Open, FileAccess.Read)
+            Using fs As New FileStream(InputFile, FileMode.Open, FileAccess.Read)
             Dim rd As New StreamReader(fs)
             Dim buf As String
             buf = rd.ReadLine
@@ -316,6 +316,7 @@ Public Class OMRScan
             End While
             RaiseEvent SessionComplete()
             fs.Close()
+            End Using
         Catch e As Runtime.InteropServices.COMException
             ErrorText = "Error: " & e.Message & " #(" & Hex(e.ErrorCode) & ")"
             MsgBox(ErrorText)
