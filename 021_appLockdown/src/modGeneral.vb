@@ -577,9 +577,9 @@ Module modGeneral
             'Do we have tens and if not just the ones
             If Mid(CStr(strAmount), 2, 1) <> "0" Then
                 ' When the tens digit is not zero, both remaining digits go to ConvertTens, which
-                ' handles the teens. Otherwise only the last digit is spelled.
+                ' handles the teens. Otherwise only a nonzero last digit is spelled.
                 strOfTheHundreds = strOfTheHundreds & ConvertTens(Mid(CStr(strAmount), 2))
-            Else
+            ElseIf Right(CStr(strAmount), 1) <> "0" Then
                 strOfTheHundreds = strOfTheHundreds & ConvertDigit(Mid(CStr(strAmount), 3))
             End If
 
@@ -1959,11 +1959,11 @@ Module modGeneral
     End Function
 
     Public Function SaveFileDialogPath(Description As String, InitialDirectory As String, MSFilter As String, SecureFilter As String) As String
-        Return SaveFileDialogPath(Description, InitialDirectory, MSFilter, SecureFilter, False, "")
+        Return SaveFileDialogPath(Description, InitialDirectory, MSFilter, SecureFilter, True, "")
     End Function
 
     Public Function SaveFileDialogPath(Description As String, InitialDirectory As String, MSFilter As String, SecureFilter As String, AddExtension As Boolean, DefaultExtension As String) As String
-        Return SaveFileDialogPath(Description, InitialDirectory, MSFilter, SecureFilter, True, "", "")
+        Return SaveFileDialogPath(Description, InitialDirectory, MSFilter, SecureFilter, AddExtension, DefaultExtension, "")
     End Function
 
     ''' <summary>
@@ -2041,11 +2041,11 @@ Module modGeneral
             IsValid = False
         Else
             ' Non-digit characters are removed, so "123-45-6789" and "123 45 6789" both reduce to
-            ' "123456789". The character class also excludes '+', so a plus sign is kept.
-            Dim Digits As String = Regex.Replace(SSN, "([^\d+])", Function(m As Match) New String(CChar(String.Empty), m.Length)).Replace(vbNullChar, String.Empty)
-            ' Convert.ToInt32 runs before the length check. Input with more than ten digits throws
-            ' an OverflowException here rather than returning False.
-            Dim SSNNumber As Integer = If(String.IsNullOrWhiteSpace(Digits), 0, Convert.ToInt32(Digits))
+            ' "123456789". A plus sign is removed as well.
+            Dim Digits As String = Regex.Replace(SSN, "([^\d])", Function(m As Match) New String(CChar(String.Empty), m.Length)).Replace(vbNullChar, String.Empty)
+            ' Convert.ToInt32 runs only when there are exactly nine digits, which always fit in an
+            ' Integer. Any other length gives 0 and is rejected by the length check below.
+            Dim SSNNumber As Integer = If(Digits.Length <> 9, 0, Convert.ToInt32(Digits))
 
             If Digits.Length <> 9 Then
                 IsValid = False
