@@ -683,4 +683,20 @@ Public Class ImportExportTests
         Assert.Equal("9 ELM ST", Assert.Single(Contacts).HomeStreet.Trim)
     End Sub
 
+    ''' <summary>
+    ''' The jail's resident file names a booth in location 4 but leaves the address columns off: the
+    ''' resident of that line is opened all the same.
+    ''' </summary>
+    <Fact>
+    Public Sub SmartResidentLineWithLocation4AndNoAddressOpensTheResident()
+        Dim FileName As String = Path.Combine(_Folder, "smart.txt")
+        File.WriteAllLines(FileName, {"5001;SR100;SAM;;SMART;;;M;01/02/1980;01/05/2026;A;1;2;BOOTH3"})
+        Dim Import As New SmartResidentIO With {.FileName = FileName}
+        Import.Import()
+
+        Dim Residents As New FinancialEntityList
+        Residents.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, "SR100")
+        Assert.Equal("BOOTH3", Assert.Single(Residents).Location4.Trim)
+    End Sub
+
 End Class
