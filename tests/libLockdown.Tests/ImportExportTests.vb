@@ -699,4 +699,20 @@ Public Class ImportExportTests
         Assert.Equal("BOOTH3", Assert.Single(Residents).Location4.Trim)
     End Sub
 
+    ''' <summary>
+    ''' The Tiburon feed writes an unknown birth date as zeros: the resident of that line is opened
+    ''' all the same.
+    ''' </summary>
+    <Fact>
+    Public Sub TiburonLineWithAZeroBirthDateOpensTheResident()
+        Dim FileName As String = Path.Combine(_Folder, "tiburon.csv")
+        File.WriteAllLines(FileName, {"BK7001,TB100,TIBBS,TOM,,MAIN,A,12,20260105,0800,,,M,00000000,W,5,10,180,,,,,CPA,N"})
+        Dim Import As New TiburonIO With {.FileName = FileName}
+        Import.Import()
+
+        Dim Residents As New FinancialEntityList
+        Residents.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, "TB100")
+        Assert.True(Assert.Single(Residents).IsActive)
+    End Sub
+
 End Class
