@@ -715,4 +715,24 @@ Public Class ImportExportTests
         Assert.True(Assert.Single(Residents).IsActive)
     End Sub
 
+    ''' <summary>
+    ''' The generic export's next run gives the resident of booking 1001 a new inmate ID: the import
+    ''' finds him by his booking number and updates him, opening no second account.
+    ''' </summary>
+    <Fact>
+    Public Sub FenbedexImportMatchesAResidentWithANewInmateIDByHisBookingNumber()
+        Dim FileName As String = Path.Combine(_Folder, "fenbedex.csv")
+        Dim Line As Func(Of String, String) = Function(InmateID) "1001,," & InmateID & ",FRAN,,FENN,,,F,01021980,01052026,,,A,1,2,,1,,1 MAIN ST,,TOWN,WI,53000"
+        File.WriteAllLines(FileName, {Line("FB100")})
+        Dim First As New FenbedexGenericResidentImport With {.FileName = FileName}
+        First.Import()
+        File.WriteAllLines(FileName, {Line("FB101")})
+        Dim Again As New FenbedexGenericResidentImport With {.FileName = FileName}
+        Again.Import()
+
+        Dim Residents As New FinancialEntityList
+        Residents.DBFind(True, FinancialEntityList.DBFindEnum.BookingID, "1001")
+        Assert.Equal("FB101", Assert.Single(Residents).ResidentIDString.Trim)
+    End Sub
+
 End Class
