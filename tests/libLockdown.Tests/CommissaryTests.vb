@@ -260,4 +260,20 @@ Public Class CommissaryTests
         Assert.Equal(200L, Commission)
     End Sub
 
+    ''' <summary>
+    ''' With weights shown in pounds, a product weight of 2 lb is saved as 32 ounces (32000 thousandths
+    ''' of an ounce) and shown again as 2 lb.
+    ''' </summary>
+    <Fact>
+    Public Sub AWeightEnteredInPoundsIsSavedAsItsOunces()
+        Dim Saved As modMisc.MassDisplayFormat = Globals.GlobalSettings.UserOptions.ProductMassDisplayFormat
+        Globals.GlobalSettings.UserOptions.ProductMassDisplayFormat = modMisc.MassDisplayFormat.Pound
+        Try
+            Assert.Equal(32000, ConvertMassToSave(2))
+            Assert.Equal(2.0, ConvertMassToDisplay(ConvertMassToSave(2)))
+        Finally
+            Globals.GlobalSettings.UserOptions.ProductMassDisplayFormat = Saved
+        End Try
+    End Sub
+
 End Class
