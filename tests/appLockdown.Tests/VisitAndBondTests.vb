@@ -298,4 +298,55 @@ Public Class VisitAndBondTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A resident's bond edited as the bond list opens it (Edit mode): the conditions checked and
+    ''' the custom condition typed are saved to its detail.
+    ''' </summary>
+    <Fact>
+    Public Sub ABondsConditionsChangedInItsEditAreSaved()
+        Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+        Dim Agency As FinancialEntity = NewAgency(Tag)
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("CND" & Tag, FinancialEntity.EntityGroupEnum.Resident, 0)
+        Dim BondID As Long = Resident.CreateBond(Nothing, Agency, 20000, Transaction.BondTypes.Cash, "", "CASE-" & Tag, "", "", "", "",
+                                                 False, False, False, "", #1/1/1900#, "", 0, Now, Now, "", 0, 0, False, #1/1/1900#)
+        Dim Bonds As New TransactionList
+        Bonds.DBFind(True, TransactionList.DBFindEnum.TransactionByID, BondID)
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Dim Filled As Boolean = False, Tries As Integer = 0
+        Dim Edit As New frmBondEdit
+        Try
+            Edit.Resident = Resident
+            Edit.Bond = Bonds(0)
+            ' Once the bond is loaded into the dialog, conditions 1 and 3 and a custom condition are
+            ' set and it is saved as its Save button does.
+            Window.OnDialog = Function(f As Form)
+                                  If f Is Edit AndAlso Not Filled Then
+                                      Tries += 1
+                                      If Part(f, "txtCaseNumber").Text <> "CASE-" & Tag Then Return Tries < 30
+                                      Filled = True
+                                      Part(f, "chkCondition1").Checked = True
+                                      Part(f, "chkCondition3").Checked = True
+                                      Part(f, "chkCustomCondition").Checked = True
+                                      Part(f, "txtCustomCondition").Text = "No contact " & Tag
+                                      f.BeginInvoke(New Action(Sub() Handler(f, "cmdSave_Click")))
+                                      Return True
+                                  End If
+                                  Return ReportScreenTests.Record(Seen)(f)
+                              End Function
+            Window.Watch(Sub() Edit.ShowDialog(frmBondEdit.Mode.Edit))
+            Assert.True(Filled, String.Join(vbLf, Seen))
+        Finally
+            Edit.Dispose()
+            Window.Close()
+        End Try
+        Dim Details As New TransactionDetailList
+        Details.DBFind(Bonds, TransactionDetailList.DBFindListEnum.ByTransactionID)
+        Dim Detail As TransactionDetail = Details.Find(TransactionDetailList.FindEnum.ByTransactionID, BondID)
+        Assert.True(Detail.Condition1)
+        Assert.False(Detail.Condition2)
+        Assert.True(Detail.Condition3)
+        Assert.Equal("No contact " & Tag, Detail.CustomCondition)
+    End Sub
+
 End Class
