@@ -186,6 +186,29 @@ Public Class OptionsScreensTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The jail-management interface set (Portage) shows checked in the admin options' interface
+    ''' list, and a save of the options keeps it the current interface.
+    ''' </summary>
+    <Fact>
+    Public Sub AdminOptionsShowAndKeepTheCurrentInterface()
+        Dim Options As UserOptions = Globals.GlobalSettings.UserOptions
+        Dim Before As TFFileIOBase.Interfaces = Options.CurrentLANDAVELInterface
+        Dim Checked As New List(Of String)
+        Options.CurrentLANDAVELInterface = TFFileIOBase.Interfaces.Portage
+        Try
+            AdminOptionsToolsTests.InAdminOptions(Sub(d)
+                                                      Dim Interfaces As CheckedListBox = d.Controls.Find("clbInterfaces", True).OfType(Of CheckedListBox).First()
+                                                      Checked.AddRange(Interfaces.CheckedItems.Cast(Of Object).Select(Function(i) i.ToString))
+                                                      AdminOptionsToolsTests.ClickOnItsTab(d, "cmdSave")
+                                                  End Sub)
+            Assert.Equal({"Portage"}, Checked)
+            Assert.Equal(TFFileIOBase.Interfaces.Portage, Options.CurrentLANDAVELInterface)
+        Finally
+            Options.CurrentLANDAVELInterface = Before
+        End Try
+    End Sub
+
     <Fact>
     Public Sub EachProgramAndHelpEntryOpensItsScreen()
         Dim Window As New ScreenEntries
