@@ -55,6 +55,34 @@ Public Class ResidentScreenTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A receipt for a deposit whose last line was posted 62 minutes after it shows the main
+    ''' balance as it stood after that deposit, not the balance after the later one.
+    ''' </summary>
+    <Fact>
+    Public Sub AReceiptAnHourBeforeItsLastLineShowsTheBalanceOfItsDeposit()
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("RCT" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 0)
+        Dim Posted As Date = Now.AddMinutes(-62)
+        Resident.CashReceipt(Globals.GlobalSettings.Database, Nothing, 1000, "Deposit", Transaction.AddTypeEnum.Cash, Posted.AddMinutes(-1), Posted.AddMinutes(-1))
+        Dim MainID As Long = Resident.CashReceipt(Globals.GlobalSettings.Database, Nothing, 500, "Deposit", Transaction.AddTypeEnum.Cash, Posted, Posted)
+        Dim LastID As Long = Resident.CashReceipt(Globals.GlobalSettings.Database, Nothing, 300, "Deposit", Transaction.AddTypeEnum.Cash, Posted.AddMinutes(62), Posted.AddMinutes(62))
+        Dim Main As New TransactionList, Last As New TransactionList
+        Main.DBFind(True, TransactionList.DBFindEnum.TransactionByID, MainID)
+        Last.DBFind(True, TransactionList.DBFindEnum.TransactionByID, LastID)
+        Dim Saved As Boolean = Globals.GlobalSettings.UserOptions.ReceiptCurrentBalance
+        Dim Accounts As New Text.StringBuilder, Balances As New Text.StringBuilder
+        Globals.GlobalSettings.UserOptions.ReceiptCurrentBalance = False
+        Try
+            ReportFunctions.BuildReceiptAccountBalanceList(Resident, Main(0), New clDatabase.AccountChanges, Last(0).DatePosted, CInt(LastID), False, 0, Accounts, Balances)
+        Finally
+            Globals.GlobalSettings.UserOptions.ReceiptCurrentBalance = Saved
+        End Try
+        Assert.Equal(1800L, CLng(Resident.GetPrimaryAccountBalance(OpenSite.Bank.BankAccountID)))
+        Dim Lines As String() = Balances.ToString.Split({vbNewLine}, StringSplitOptions.None)
+        Dim Row As Integer = Array.FindIndex(Accounts.ToString.Split({vbNewLine}, StringSplitOptions.None), Function(l) l.EndsWith("Main Balance:") AndAlso l.StartsWith(If(Globals.GlobalSettings.BankAccountsAll.Count > 1, OpenSite.Bank.AccountName, "")))
+        Assert.Equal(MoneyFormat(1500), Lines(Row))
+    End Sub
+
     <Fact>
     Public Sub ResidentLinksChangeThePhonePasswordAndStartANewAutoID()
         Dim Resident As FinancialEntity = OpenSite.OpenEntity("PWD" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 0)
