@@ -42,4 +42,41 @@ Public Class BankingScreensTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Check Export of one day with its default times (12:00 AM to 11:59 PM), in the SAND
+    ''' positive-pay format: a check posted in the last minute of the day is in the file.
+    ''' </summary>
+    <Fact>
+    Public Sub CheckExportOfADayTakesACheckPostedInItsLastMinute()
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("CXP" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 5000)
+        Dim Day As Date = Today.AddDays(-1)
+        Dim Number As Long = New Random().Next(800000, 900000)
+        Resident.CheckDisbursement(Globals.GlobalSettings.Database, Nothing, "JOHN SMITH", Number, 1500, "", False, True, Day.AddSeconds(86370), Day.AddSeconds(86370), "", 0, 0, OpenSite.Bank.BankAccountID, False)
+        Dim Format As TFFileIOBase.PositivePayFormats = Globals.GlobalSettings.UserOptions.PositivePayFormat
+        Globals.GlobalSettings.UserOptions.PositivePayFormat = TFFileIOBase.PositivePayFormats.SAND
+        Dim Window As New ScreenEntries
+        Dim Messages As New List(Of String)
+        Dim Exported As Boolean = False
+        Try
+            Window.OnDialog = Function(f As Form)
+                                  If TypeOf f Is frmCheckExport AndAlso Not Exported Then
+                                      Exported = True
+                                      MainWindowTests.Find(Of Infragistics.Win.UltraWinSchedule.UltraCalendarCombo)(f, "dtStart").Value = Day
+                                      MainWindowTests.Find(Of Infragistics.Win.UltraWinSchedule.UltraCalendarCombo)(f, "dtEnd").Value = Day
+                                      f.BeginInvoke(New Action(AddressOf MainWindowTests.Find(Of Button)(f, "cmdExport").PerformClick))
+                                      Return True
+                                  End If
+                                  Return ReportScreenTests.Record(Messages)(f)
+                              End Function
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Check Export"))
+            Assert.True(Exported)
+            Assert.Empty(Messages)
+            Dim Exports As String = Path.Combine(Globals.GlobalSettings.StationConfig.SiteFolder, "arp_" & Date.Now.ToString("MMddyyyy") & ".txt")
+            Assert.Contains(CStr(Number), File.ReadAllLines(Exports).Select(Function(l) l.Split(","c)(0)))
+        Finally
+            Globals.GlobalSettings.UserOptions.PositivePayFormat = Format
+            Window.Close()
+        End Try
+    End Sub
+
 End Class
