@@ -88,4 +88,43 @@ Public Class WorkReleaseDeductionTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' An employer opened from Work Release › Employers and saved keeps the deduction interval
+    ''' stored on its detail.
+    ''' </summary>
+    <Fact>
+    Public Sub AnEmployerSavedFromItsEditorKeepsItsIntervalType()
+        Dim Employer As FinancialEntity = OpenSite.OpenEntity("EMP" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Employer, 0)
+        Dim Detail As CustomerDetail = New CustomerDetailList().NewCustomerDetail
+        Detail.EntityID = Employer.EntityID
+        Detail.DeductionRuleIntervalType = IDeductionRule.IntervalTypeEnum.Day
+        Detail.DBNew(Nothing)
+        Dim Window As New ScreenEntries
+        Dim Messages As New List(Of String)
+        Dim Saved As Boolean = False
+        Try
+            Window.OnDialog = ReportScreenTests.Record(Messages)
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Employers"))
+            Dim Screen As ucEmployers = DirectCast(Window.TopScreen(), ucEmployers)
+            Dim Grid As UltraGrid = MainWindowTests.Find(Of UltraGrid)(Screen, "gridEmployers")
+            Grid.Rows.Cast(Of UltraGridRow).Single(Function(r) CInt(r.Cells("EntityID").Value) = Employer.EntityID).Selected = True
+            Window.OnDialog = Function(f As Form)
+                                  If TypeOf f Is frmEmployerEdit AndAlso Not Saved Then
+                                      Saved = True
+                                      f.BeginInvoke(New Action(AddressOf MainWindowTests.Find(Of Button)(f, "cmdSave").PerformClick))
+                                      Return True
+                                  End If
+                                  Return ReportScreenTests.Record(Messages)(f)
+                              End Function
+            Window.Watch(Sub() GetType(ucEmployers).GetMethod("gridEmployers_DoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Screen, {Grid, EventArgs.Empty}))
+            Assert.True(Saved)
+            Assert.Empty(Messages)
+            Dim Details As New CustomerDetailList
+            Details.DBFind(CustomerDetailList.DBFindEnum.ByEntityID, Employer.EntityID)
+            Assert.Equal(IDeductionRule.IntervalTypeEnum.Day, Details.Item(0).DeductionRuleIntervalType)
+        Finally
+            Window.Close()
+        End Try
+    End Sub
+
 End Class
