@@ -98,4 +98,61 @@ Public Class InventoryScreenTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A new kit part whose quantity is no number: Save refuses it, and Close then leaves the kit
+    ''' without the part.
+    ''' </summary>
+    <Fact>
+    Public Sub AKitPartRefusedForItsQuantityIsNotKeptOnClose()
+        Dim Code As Integer = New Random().Next(100000, 900000)
+        Dim Made As New List(Of Product)
+        For Each Name As String In {"KIT ", "PART "}
+            Dim p As Product = New ProductList().NewProduct
+            p.OrderCode = Code + Made.Count
+            p.ShortDescription = Name & Code
+            p.IsActive = True
+            p.GroupID = Globals.GlobalSettings.SiteProductGroups(0).GroupID
+            p.DBNew()
+            Made.Add(p)
+        Next
+        Dim Window As New ScreenEntries
+        Dim Messages As New List(Of String)
+        Dim Kit As New frmINVKitProducts
+        Dim Stage As Integer = 0
+        Try
+            Kit.ProductID = Made(0).ProductID
+            Kit.Start()
+            Window.OnDialog = Function(f As Form)
+                                  If TypeOf f Is frmINVKitProducts Then
+                                      If Stage = 0 Then
+                                          Stage = 1
+                                          f.BeginInvoke(New Action(AddressOf MainWindowTests.Find(Of Button)(f, "cmdNew").PerformClick))
+                                      End If
+                                      Return Stage < 3
+                                  ElseIf TypeOf f Is frmINVKitEdit Then
+                                      If Stage = 1 Then
+                                          Stage = 2
+                                          Dim Choices As Infragistics.Win.UltraWinEditors.UltraComboEditor = MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(f, "cmbProduct")
+                                          Choices.SelectedItem = Choices.Items.Cast(Of Infragistics.Win.ValueListItem).Single(Function(i) CInt(i.DataValue) = Made(1).ProductID)
+                                          MainWindowTests.Find(Of Control)(f, "txtQty").Text = "two"
+                                          f.BeginInvoke(New Action(Sub()
+                                                                       MainWindowTests.Find(Of Button)(f, "cmdSave").PerformClick()
+                                                                       MainWindowTests.Find(Of Button)(f, "CmdClose").PerformClick()
+                                                                       Stage = 3
+                                                                   End Sub))
+                                      End If
+                                      Return True
+                                  End If
+                                  Return ReportScreenTests.Record(Messages)(f)
+                              End Function
+            Window.Watch(Sub() Kit.ShowDialog())
+            Assert.Equal(3, Stage)
+            Assert.Contains("valid quantity", Assert.Single(Messages))
+            Dim Parts As KitProductsList = DirectCast(GetType(frmINVKitProducts).GetProperty("KitProducts", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Kit), KitProductsList)
+            Assert.Empty(Parts.Cast(Of KitProducts))
+        Finally
+            Window.Close()
+        End Try
+    End Sub
+
 End Class
