@@ -524,6 +524,45 @@ Public Class CommissaryCycleTests
     End Sub
 
     ''' <summary>
+    ''' Inventory › Vendor Order Report on a machine that writes dates day first: its Last Month
+    ''' preset sets the first and the last day of last month.
+    ''' </summary>
+    <Fact>
+    Public Sub TheVendorOrderReportsLastMonthIsLastMonthWhereDatesAreDayFirst()
+        Dim Window As New ScreenEntries
+        Dim Dates As New List(Of Date)
+        Dim Shown As New List(Of String)
+        Try
+            Window.OnDialog = Function(f As Form)
+                                  Shown.Add(MessageOf(f))
+                                  If Not TypeOf f Is frmINVVendorOrdersReport Then Return False
+                                  ' The preset is picked where the dialog runs, in a day-first culture.
+                                  Dim SavedCulture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+                                  Try
+                                      Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+                                      Dim Quick As Infragistics.Win.UltraWinEditors.UltraComboEditor = MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(f, "cmbQuickDates")
+                                      Quick.SelectedIndex = Enumerable.Range(0, Quick.Items.Count).First(Function(i) Quick.Items(i).DisplayText = "Last Month")
+                                      For Each Box As String In {"dtStartDate", "dtEndDate"}
+                                          Dates.Add(CDate(MainWindowTests.Find(Of Infragistics.Win.UltraWinSchedule.UltraCalendarCombo)(f, Box).Value))
+                                      Next
+                                  Catch ex As Exception
+                                      Shown.Add(ex.ToString)
+                                  Finally
+                                      Threading.Thread.CurrentThread.CurrentCulture = SavedCulture
+                                  End Try
+                                  f.Close()
+                                  Return True
+                              End Function
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Vendor Order Report"))
+        Finally
+            Window.Close()
+        End Try
+        Dim First As Date = New Date(Date.Today.Year, Date.Today.Month, 1).AddMonths(-1)
+        Assert.True(Dates.Count = 2, String.Join(vbLf, Shown))
+        Assert.Equal({First, First.AddMonths(1).AddDays(-1)}, Dates.Select(Function(d) d.Date))
+    End Sub
+
+    ''' <summary>
     ''' Orders › Menus › View: the order menu lists the products by code with their prices on the
     ''' store's price list, and not a product the list does not price.
     ''' </summary>
