@@ -151,6 +151,57 @@ Public Class ResidentPaymentsTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A released resident's new payment plan, from the plan tasks' New: its agreement proposes
+    ''' today's day of the month as the due day (the 28th from the 28th on), and the first payment on
+    ''' that day next month.
+    ''' </summary>
+    <Fact>
+    Public Sub ANewPaymentPlanIsProposedDueOnTodaysDayOfTheMonth()
+        Dim Fund As FinancialEntity = OpenSite.OpenEntity("PPF" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.SiteFund, 0)
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("PPD" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 0)
+        Resident.BillInternal(Nothing, Fund, 4000, "Medical", Transaction.BillTypeEnum.SalesFees, CInt(OpenSite.Bank.BankAccountID), 0, Date.Now, Date.Now)
+        Resident.CloseEntity()
+        Dim Window As New ScreenEntries
+        Dim Proposed As New List(Of Object)
+        Dim Shown As New List(Of String)
+        Try
+            Dim Screen As ucInmate = ResidentBillingScreenTests.OpenResidentScreen(Window)
+            GetType(ucInmate).GetMethod("UcInmateFindDropdown1_InmateSelected", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Screen, {Resident, True})
+            Dim NewClicked As Boolean = False
+            Window.OnDialog = Function(f As Form)
+                                  If TypeOf f Is frmPaymentPlanTasks Then
+                                      ' Kept open until the agreement is read, then closed.
+                                      If NewClicked Then Return Proposed.Count = 0
+                                      NewClicked = True
+                                      Dim Press As Button = MainWindowTests.Find(Of Button)(f, "cmdNew")
+                                      f.BeginInvoke(New Action(AddressOf Press.PerformClick))
+                                      Return True
+                                  ElseIf TypeOf f Is frmPlanAgreement Then
+                                      If Proposed.Count = 0 Then
+                                          Try
+                                              Proposed.Add(CInt(MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(f, "cmbDueDate").SelectedItem.DataValue))
+                                              Proposed.Add(CDate(MainWindowTests.Find(Of Infragistics.Win.UltraWinSchedule.UltraCalendarCombo)(f, "dtFirstPayDate").Value).Date)
+                                          Catch ex As Exception
+                                              Shown.Add(ex.ToString)
+                                          End Try
+                                      End If
+                                      f.Close()
+                                      Return True
+                                  End If
+                                  Shown.Add(f.GetType.Name & ":" & f.Text)
+                                  Return False
+                              End Function
+            Window.Watch(Sub() ScreenEntries.ClickItem(Screen, MainWindowTests.Find(Of UltraExplorerBar)(Screen, "UltraExplorerBar1"), "Plan Agreement Form"))
+        Finally
+            Window.Close()
+        End Try
+        Dim Day As Integer = Math.Min(Date.Today.Day, 28)
+        Dim NextMonth As Date = Date.Today.AddMonths(1)
+        Assert.True(Proposed.Count = 2, String.Join(vbLf, Shown))
+        Assert.Equal({CObj(Day), CObj(New Date(NextMonth.Year, NextMonth.Month, Day))}, Proposed)
+    End Sub
+
     <Fact>
     Public Sub PayStubShowsTheStubOfThePayrollPaymentChosen()
         Dim Facility As Integer = Globals.GlobalSettings.CurrentFacility.FacilityID
