@@ -462,4 +462,53 @@ Public Class ResidentAreaTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Merge Accounts where transactions on closed residents are disabled: an active resident is
+    ''' chosen as the starting account, then an inactive one in the same field, which is refused
+    ''' and clears the field; saving with a target asks for a starting account and merges nothing.
+    ''' </summary>
+    <Fact>
+    Public Sub ARefusedInactiveStartingAccountLeavesNoneToMerge()
+        Dim Active As FinancialEntity = OpenSite.OpenEntity("MRA" & Unique(), FinancialEntity.EntityGroupEnum.Resident, 1000)
+        Dim Target As FinancialEntity = OpenSite.OpenEntity("MRT" & Unique(), FinancialEntity.EntityGroupEnum.Resident, 500)
+        Dim Closed As FinancialEntity = OpenSite.OpenEntity("MRC" & Unique(), FinancialEntity.EntityGroupEnum.Resident, 0)
+        Closed.IsActive = False
+        Closed.DBUpdate()
+        Dim Saved As Boolean = Globals.GlobalSettings.UserOptions.DisableTransactionsOnClosedResidents
+        Globals.GlobalSettings.UserOptions.DisableTransactionsOnClosedResidents = True
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Try
+            Dim Chosen As Boolean = False
+            Dim Waited As Integer = 0
+            Window.OnDialog = Function(f As Form)
+                                  If Not TypeOf f Is frmResidentMerge Then Return ReportScreenTests.Record(Seen)(f)
+                                  ' The dialog closes itself once saved; one still open after 6 s is closed.
+                                  Waited += 1
+                                  If Chosen Then Return Waited < 40
+                                  Chosen = True
+                                  f.BeginInvoke(New Action(Sub()
+                                                               Dim Pick = Sub(Handler As String, Entity As FinancialEntity) GetType(frmResidentMerge).GetMethod(Handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {Entity, True})
+                                                               Pick("ucStartAccount_AccountSelected", Active)
+                                                               Pick("ucStartAccount_AccountSelected", Closed)
+                                                               Pick("ucTargetAccount_AccountSelected", Target)
+                                                               MainWindowTests.Find(Of Button)(f, "cmdSave").PerformClick()
+                                                               If Not f.IsDisposed Then f.Close()
+                                                           End Sub))
+                                  Return True
+                              End Function
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Merge Accounts"))
+            Assert.True(Chosen)
+            Assert.Contains("MessageBoxForm [Please select a starting account first.]", Seen)
+            Assert.Equal(1000, Active.GetPrimaryAccountBalance(OpenSite.Bank.BankAccountID))
+            Assert.Equal(500, Target.GetPrimaryAccountBalance(OpenSite.Bank.BankAccountID))
+        Finally
+            Globals.GlobalSettings.UserOptions.DisableTransactionsOnClosedResidents = Saved
+            For Each Popup As frmMsgPopup In Application.OpenForms.OfType(Of frmMsgPopup).ToArray
+                Popup.Close()
+            Next
+            Window.Close()
+        End Try
+    End Sub
+
 End Class
