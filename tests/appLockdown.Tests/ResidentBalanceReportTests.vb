@@ -51,6 +51,35 @@ Public Class ResidentBalanceReportTests
     End Sub
 
     ''' <summary>
+    ''' Last Month on the resident report screen, picked where dates are written day first (en-GB),
+    ''' sets the range to the first and the last day of last month.
+    ''' </summary>
+    <Fact>
+    Public Sub LastMonthIsTheWholeOfLastMonthWhereDatesAreWrittenDayFirst()
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Window.OnDialog = ReportScreenTests.Record(Seen)
+        Dim Culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "ResidentReports"))
+            Dim Screen As Control = Window.TopScreen()
+            Assert.IsType(Of ucResBalancePrinting)(Screen)
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+            Dim Dates As UltraComboEditor = MainWindowTests.Find(Of UltraComboEditor)(Screen, "cmbQuickDates")
+            Dates.SelectedItem = Dates.Items.Cast(Of Infragistics.Win.ValueListItem).Single(Function(i) i.DisplayText = "Last Month")
+            Dim First As New Date(Today.AddMonths(-1).Year, Today.AddMonths(-1).Month, 1)
+            Assert.Equal(First, CDate(MainWindowTests.Find(Of Infragistics.Win.UltraWinSchedule.UltraCalendarCombo)(Screen, "dtStartDate").Value).Date)
+            Assert.Equal(First.AddMonths(1).AddDays(-1), CDate(MainWindowTests.Find(Of Infragistics.Win.UltraWinSchedule.UltraCalendarCombo)(Screen, "dtEndDate").Value).Date)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Culture
+            While Window.MainForm.DisplayStack.IsDisplayActive
+                Window.MainForm.DisplayStack.CloseScreen()
+            End While
+            Window.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Print runs the report and starts its document on the report's printer with the pages it
     ''' made (under Mono with no printer installed the job goes no further than its start).
     ''' </summary>
