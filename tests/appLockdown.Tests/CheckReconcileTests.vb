@@ -115,4 +115,18 @@ Public Class CheckReconcileTests
         End Try
     End Sub
 
+    ''' <summary>A check of $100.00 spells its amount "One Hundred Dollars", with no "Zero" for the ones.</summary>
+    <Fact>
+    Public Sub ACheckOfAWholeHundredSpellsItsAmountInWords()
+        Dim Payee As FinancialEntity = OpenSite.OpenEntity("WORDS1", FinancialEntity.EntityGroupEnum.Resident, 20000)
+        Dim Checks As New TransactionList
+        Checks.DBFind(True, TransactionList.DBFindEnum.TransactionByID, Payee.CheckDisbursement(Globals.GlobalSettings.Database, Nothing, "WORDS PAYEE", 7101, 10000, "", False, False, Now, Now, "", 0, 0, OpenSite.Bank.BankAccountID, False))
+        Dim Residents As New FinancialEntityList
+        Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Payee.EntityID)
+        Dim Report As New rptCheckPrint With {.Residents = Residents, .Transactions = Checks}
+        Report.Run()
+        Dim Text As String = String.Join(vbLf, Report.Document.Pages.Select(Function(p) p.GetText()))
+        Assert.Contains("One Hundred Dollars And No Cents", Text)
+    End Sub
+
 End Class
