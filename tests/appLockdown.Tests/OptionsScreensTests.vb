@@ -285,4 +285,23 @@ Public Class OptionsScreensTests
         Assert.True(Saved(0).IsPasswordMatch("CHANGED#2027"))
     End Sub
 
+    ''' <summary>
+    ''' On a user's security dialog the Administrator preset ticks Settlements; a lower preset picked
+    ''' after it, Resident View Only, clears the box again, so the user is not saved with that right.
+    ''' </summary>
+    <Fact>
+    Public Sub ALowerAccessPresetPickedAfterAdministratorClearsSettlements()
+        Using Security As New frmUserSecurity
+            Dim Level As Infragistics.Win.UltraWinEditors.UltraComboEditor = DirectCast(Security.Controls.Find("cmbAccessLevel", True).Single(), Infragistics.Win.UltraWinEditors.UltraComboEditor)
+            Dim Settlements As Infragistics.Win.UltraWinEditors.UltraCheckEditor = DirectCast(Security.Controls.Find("chkSettlements", True).Single(), Infragistics.Win.UltraWinEditors.UltraCheckEditor)
+            Dim Ticked As New List(Of Boolean)
+            For Each Preset As String In {"Administrator", "Resident View Only"}
+                Level.SelectedIndex = Level.Items.Cast(Of Infragistics.Win.ValueListItem).ToList().FindIndex(Function(i) i.DisplayText = Preset)
+                CommissaryCycleTests.Handle(Security, "cmbAccessLevel_SelectionChangeCommitted")
+                Ticked.Add(Settlements.Checked)
+            Next
+            Assert.Equal({True, False}, Ticked)
+        End Using
+    End Sub
+
 End Class
