@@ -8,7 +8,7 @@ Imports Visits = libLockdown.VisitationLogService
 ''' stubs/VisitationLogService, reached through the VisitationLogEndpoint option), a nonresident
 ''' bond recorded through its dialog from the main window's menu, a resident's bond entered with
 ''' the resident screen's New Bond (its dates left blank), and paid bonds swept to their agency by the bond sweep and the
-''' advanced bond sweep.
+''' advanced bond sweep; the daily bond payment summary of a day with a bond-type bill that names no bond.
 ''' </summary>
 <Collection("Program")>
 Public Class VisitAndBondTests
@@ -236,6 +236,38 @@ Public Class VisitAndBondTests
         Dim Check As Transaction = Sweep(True, Agency, BondID)
         Assert.Equal(Agency.EntityID, Check.PrimaryEntityID)
         Assert.Equal(50000L, CLng(Check.WriteAmount))
+    End Sub
+
+    ''' <summary>
+    ''' Bond Reports › Daily Payment Summary viewed for today, a day with a resident's bond-type
+    ''' bill to an agency that names no bond (OrigTransactionID 0, no parent): the report lays the
+    ''' day out with no error.
+    ''' </summary>
+    <Fact>
+    Public Sub TheDailyBondPaymentSummaryShowsADayWithABillNamingNoBond()
+        Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+        Dim Agency As FinancialEntity = NewAgency(Tag)
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("BPS" & Tag, FinancialEntity.EntityGroupEnum.Resident, 2000)
+        Resident.BillInternal(Nothing, Agency, 500, "Bond fee", Transaction.BillTypeEnum.Bond, CInt(OpenSite.Bank.BankAccountID), 0, Now, Now)
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Window.OnDialog = ReportScreenTests.Record(Seen)
+        Try
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Bond Reports"))
+            Dim Screen As Control = Window.TopScreen()
+            Assert.Equal("ucBondPrinting", Screen.GetType.Name)
+            MainWindowTests.Find(Of CheckBox)(Screen, "chkDailyPaymentSummary").Checked = True
+            Window.Watch(Sub() MainWindowTests.Find(Of Button)(Screen, "cmdView").PerformClick())
+            Dim Top As Control = Window.TopScreen()
+            Assert.True(TypeOf Top Is ucReportViewer, "View showed " & If(Top Is Nothing, "nothing", Top.GetType.Name) & " " & String.Join("; ", Seen))
+            Dim Text As String = String.Join(vbLf, MainWindowTests.Find(Of GrapeCity.ActiveReports.Viewer.Win.Viewer)(Top, "Viewer1").Document.Pages.Select(Function(Page) Page.GetText()))
+            Assert.True(Text.Contains("Bond Payments Summary") AndAlso Not Seen.Any(Function(d) d.Contains("Exception")), Text & " " & String.Join("; ", Seen))
+        Finally
+            While Window.MainForm.DisplayStack.IsDisplayActive
+                Window.MainForm.DisplayStack.CloseScreen()
+            End While
+            Window.Close()
+        End Try
     End Sub
 
     <Fact>
