@@ -5,7 +5,7 @@ Imports System.Reflection
 ''' row made here where the report lists one: the debt payments, cash drawer, money receipt,
 ''' deposit, check, write-off, invoice and TRIP reports (whose finds TransactionList lacked), the
 ''' all-transactions report behind its "are you sure" prompt, and the property reports of a site
-''' with an inventory location.
+''' with an inventory location; and the PRITANIX cash disbursements report on a day-first machine.
 ''' </summary>
 <Collection("Program")>
 Public Class ReportScreenViewTests
@@ -122,6 +122,46 @@ Public Class ReportScreenViewTests
                 Window.MainForm.DisplayStack.CloseScreen()
             End While
             Window.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The PRITANIX cash disbursements report on a machine whose dates read day first (English, UK),
+    ''' over two residents opened with $12.34 each, one on 13 and one on 14 March 2025: each prints
+    ''' under its own day, each day's total is its own 12.34.
+    ''' </summary>
+    <Fact>
+    Public Sub TheCashDisbursementsReportKeepsEachDayOnADayFirstMachine()
+        Dim Name As String = "CDD" & Guid.NewGuid.ToString("N").Substring(0, 6)
+        Dim SavedCulture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Try
+            Dim Entries As New TransactionList
+            For Each Posted As Date In {#3/13/2025 10:00:00 AM#, #3/14/2025 11:00:00 AM#}
+                Dim Resident As New FinancialEntity
+                Resident.ResidentIDString = Name & Posted.Day
+                Resident.BookingID = Name & Posted.Day
+                Resident.Name = Name & Posted.Day
+                Resident.LastName = Name & Posted.Day
+                Resident.EntityGroup = FinancialEntity.EntityGroupEnum.Resident
+                Resident.OpenEntity(Globals.GlobalSettings.Database, 1234, Transaction.AddTypeEnum.Cash, "", False, Posted, Posted, "", 0, 0, "", False, False)
+                Entries.DBFind(False, TransactionList.DBFindEnum.ByEntityID_Primary, Resident.EntityID)
+            Next
+            Dim Report As New rptCashDisbursementsPRITANIX With {.Transactions = Entries, .Title = "Cash Drawer Disbursements", .SubTitle = ""}
+            Report.Run()
+            Dim Text As String = String.Join(vbLf, Report.Document.Pages.Select(Function(Page) Page.GetText()))
+            Dim Lines As String() = Text.Split(CChar(vbLf))
+            ' Each day's header, then that day's resident only, then its total of 12.34; the grand total is 24.68.
+            Dim Day13 As Integer = Array.FindIndex(Lines, Function(l) l.Contains("13/03/2025") AndAlso Not l.Contains(Name))
+            Dim Day14 As Integer = Array.FindIndex(Lines, Function(l) l.Contains("14/03/2025") AndAlso Not l.Contains(Name))
+            Assert.True(Day13 >= 0 AndAlso Day14 > Day13, Text)
+            Dim Block13 As String() = Lines.Skip(Day13).Take(Day14 - Day13).ToArray, Block14 As String() = Lines.Skip(Day14).ToArray
+            Assert.True(Block13.Any(Function(l) l.Contains(Name & "13") AndAlso l.Contains("12.34")) AndAlso Not Block13.Any(Function(l) l.Contains(Name & "14")), Text)
+            Assert.True(Block14.Any(Function(l) l.Contains(Name & "14") AndAlso l.Contains("12.34")) AndAlso Not Block14.Any(Function(l) l.Contains(Name & "13")), Text)
+            Assert.True(Block13.Any(Function(l) l.Contains("Total:") AndAlso l.Contains("12.34")), Text)
+            Assert.True(Lines.Any(Function(l) l.Contains("Grand Total:") AndAlso l.Contains("24.68")), Text)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = SavedCulture
         End Try
     End Sub
 
