@@ -4,7 +4,8 @@ Imports Visits = libLockdown.VisitationLogService
 
 ''' <summary>
 ''' The visitor screen against the visitation log stand-in (stubs/VisitationLogService), hosted
-''' here and reached through the program's VisitationLogEndpoint option.
+''' here and reached through the program's VisitationLogEndpoint option; the all inmate visits
+''' report over a resident link of users the site does not list.
 ''' </summary>
 <Collection("Program")>
 Public Class VisitorScreenTests
@@ -70,6 +71,33 @@ Public Class VisitorScreenTests
             Globals.GlobalSettings.UserOptions.VisitationLogEndpoint = SavedEndpoint
             Server.Dispose()
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' The all inmate visits report over a visit whose resident link was made, and later removed,
+    ''' by users the site's user list does not hold (another site's users of the visitation log):
+    ''' the row names them "Unknown User".
+    ''' </summary>
+    <Fact>
+    Public Sub TheInmateVisitsReportNamesALinksUnlistedUsersUnknown()
+        Dim Name As String = "IVR" & Guid.NewGuid.ToString("N").Substring(0, 6)
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity(Name, FinancialEntity.EntityGroupEnum.Resident, 0)
+        Dim Residents As New FinancialEntityList
+        Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Resident.EntityID)
+        Dim Users As New UserList
+        Users.DBFind(UserList.DBFindEnum.AllUsers, 0)
+        Dim Visit As New Visits.RemoteVisits With {.VisitID = 4711, .BadgeNumber = "B" & Name, .DateTimeVisited = Now, .RemoteVisitorName = "Visitor " & Name,
+                                                   .Visiting = "Visiting " & Name, .UserID = Users(0).UserID}
+        Dim Link As New Visits.RemoteEntityVisit With {.VisitID = 4711, .EntityGUID = Resident.GUIDRef, .IsActive = False, .DateCreated = Now, .UserCreated = 987654,
+                                                       .DateUpdated = Now, .UserUpdated = 987655}
+        Dim Report As New rptAllInmateVisits With {.Visits = {Visit}, .Users = Users, .InmateVisits = {Link}, .Residents = Residents, .Title = "Inmate Visits", .SubTitle = ""}
+        Report.Run()
+        Dim Text As String = String.Join(" ", Report.Document.Pages.Select(Function(Page) Page.GetText()))
+        Assert.Contains("Visitor " & Name, Text)
+        ' Created by one unlisted user and removed by another: both are named "Unknown User".
+        Dim Row As String = System.Text.RegularExpressions.Regex.Replace(Text, "\s+", " ")
+        Assert.Contains(" by Unknown User, Removed on ", Row)
+        Assert.Equal(2, System.Text.RegularExpressions.Regex.Matches(Row, "by Unknown User").Count)
     End Sub
 
 End Class
