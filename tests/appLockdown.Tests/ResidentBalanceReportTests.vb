@@ -96,4 +96,35 @@ Public Class ResidentBalanceReportTests
         Assert.Contains("Hargreave", Started)
     End Sub
 
+    ''' <summary>
+    ''' The official certificate of a resident booked a year ago, over the default six months that
+    ''' end today: the average monthly deposits are the deposits of those six months divided by about
+    ''' six, not by the seven calendar months the window touches.
+    ''' </summary>
+    <Fact>
+    Public Sub TheCertificateAveragesTheDepositsOverTheSixMonths()
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("CPA" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 60000)
+        Resident.DateOpened = Date.Today.AddYears(-1)
+        Resident.DBUpdate()
+        Dim Residents As New FinancialEntityList
+        Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Resident.EntityID)
+        Dim EndDate As Date = Date.Today.AddDays(1).AddSeconds(-1)
+        Dim Report As New rptCertificateOfPrisonerAccount With {.EndDate = EndDate, .Duration = 6, .StartDate = EndDate.AddMonths(-6)}
+        Report.Entities = Residents
+        Dim SavedCulture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Try
+            Report.Run()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = SavedCulture
+        End Try
+        Dim Text As String = String.Join(vbLf, Report.Document.Pages.Select(Function(p) p.GetText()))
+        ' $600.00 over six months is $100.00 a month (a little less, as the window is a few days
+        ' over six months); over seven it would be $85.71.
+        Dim Deposits As System.Text.RegularExpressions.Match = System.Text.RegularExpressions.Regex.Match(Text, "DEPOSITS were\s+\$([0-9.]+)")
+        Assert.True(Deposits.Success, Text)
+        Dim Average As Decimal = Decimal.Parse(Deposits.Groups(1).Value, Globalization.CultureInfo.InvariantCulture)
+        Assert.True(Average > 95D AndAlso Average <= 100D, Text)
+    End Sub
+
 End Class
