@@ -165,6 +165,43 @@ Public Class ReportScreenViewTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A fund's resident collections with comments on a site that shows neither social security
+    ''' numbers nor locations on reports: the paying resident's row shows no social security number.
+    ''' </summary>
+    <Fact>
+    Public Sub CollectionsWithCommentsLeaveOutTheSSNWhenReportsDoNotShowIt()
+        Dim Name As String = "CWC" & Guid.NewGuid.ToString("N").Substring(0, 6)
+        Dim Fund As FinancialEntity = OpenSite.OpenEntity("F" & Name, FinancialEntity.EntityGroupEnum.SiteFund, 0)
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("R" & Name, FinancialEntity.EntityGroupEnum.Resident, 1000)
+        Resident.SocialSecurityID = "987-65-4321"
+        Resident.DBUpdate()
+        Resident.BillInternal(Nothing, Fund, 300, "Soap", Transaction.BillTypeEnum.SalesFees, CInt(OpenSite.Bank.BankAccountID), 0, Date.Now, Date.Now)
+        Dim Collections As New TransactionList
+        Collections.DBFind(True, TransactionList.DBFindEnum.dbfCollectionsInPeriod, Fund.EntityID)
+        Dim Options As UserOptions = Globals.GlobalSettings.UserOptions
+        Dim ShowSSN As Boolean = Options.ShowSSNOnReports
+        Dim ShowLocation As Boolean = Options.ShowLocationCollectionReport
+        Options.ShowSSNOnReports = False
+        Options.ShowLocationCollectionReport = False
+        Try
+            Dim Report As New rptCollectionsWithComments
+            Report.Transactions = Collections
+            Report.Title = "Resident Collections"
+            Report.Entity = Fund
+            Report.IsResidentOnlyReport = True
+            Report.ShowSSN = Options.ShowSSNOnReports Or Options.ShowLocationCollectionReport
+            Report.ShowComments = True
+            Report.Run()
+            Dim Text As String = String.Join(vbLf, Report.Document.Pages.Select(Function(Page) Page.GetText()))
+            Assert.Contains("R" & Name, Text)
+            Assert.DoesNotContain("987-65-4321", Text)
+        Finally
+            Options.ShowSSNOnReports = ShowSSN
+            Options.ShowLocationCollectionReport = ShowLocation
+        End Try
+    End Sub
+
     Friend Shared Iterator Function Boxes(ByVal Parent As Control) As IEnumerable(Of CheckBox)
         For Each c As Control In Parent.Controls
             If TypeOf c Is CheckBox Then Yield DirectCast(c, CheckBox)
