@@ -202,6 +202,62 @@ Public Class ReportScreenViewTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A fund's collections with daily subtotals for one resident group (the residents of location A):
+    ''' yesterday a resident of the group paid $1.00 and then a resident of location B paid $2.00, today
+    ''' the first paid $4.00. Each day prints its own subtotal of the group, $1.00 yesterday and $4.00
+    ''' today; yesterday's last payment being outside the group does not carry yesterday into today.
+    ''' </summary>
+    <Fact>
+    Public Sub DailyCollectionsOfAGroupPrintEachDaysOwnSubtotal()
+        Dim Name As String = "DCG" & Guid.NewGuid.ToString("N").Substring(0, 6)
+        Dim Fund As FinancialEntity = OpenSite.OpenEntity("F" & Name, FinancialEntity.EntityGroupEnum.SiteFund, 0)
+        Dim Member As FinancialEntity = OpenSite.OpenEntity("A" & Name, FinancialEntity.EntityGroupEnum.Resident, 10000)
+        Member.Location1 = "A" & Name
+        Member.DBUpdate()
+        Dim Outsider As FinancialEntity = OpenSite.OpenEntity("B" & Name, FinancialEntity.EntityGroupEnum.Resident, 10000)
+        Outsider.Location1 = "B" & Name
+        Outsider.DBUpdate()
+        Dim Group As Restriction = New RestrictionList().NewRestriction
+        Group.Name = "G" & Name
+        Group.IsActive = True
+        Group.DBNew()
+        Dim Rule As RestrictionRule = New RestrictionRuleList().NewRestrictionRule
+        Rule.RestrictionID = Group.RestrictionID
+        Rule.IsInclusive = True
+        Rule.Location1 = "A" & Name
+        Rule.DBNew()
+        Dim BankID As Integer = CInt(OpenSite.Bank.BankAccountID)
+        Member.BillInternal(Nothing, Fund, 100, "Soap", Transaction.BillTypeEnum.SalesFees, BankID, 0, Date.Now, Date.Now)
+        Outsider.BillInternal(Nothing, Fund, 200, "Soap", Transaction.BillTypeEnum.SalesFees, BankID, 0, Date.Now, Date.Now)
+        Member.BillInternal(Nothing, Fund, 400, "Soap", Transaction.BillTypeEnum.SalesFees, BankID, 0, Date.Now, Date.Now)
+        Dim Collections As New TransactionList
+        Collections.DBFind(True, TransactionList.DBFindEnum.dbfCollectionsInPeriod, Fund.EntityID)
+        Collections.ActivateFilter("", "TransactionID ASC", DataViewRowState.CurrentRows)
+        ' The first two payments were posted yesterday.
+        Dim Yesterday As Date = Date.Today.AddDays(-1).AddHours(9)
+        Collections(0).DatePosted = Yesterday
+        Collections(1).DatePosted = Yesterday.AddHours(1)
+        Collections.ActivateFilter("", "DatePosted ASC", DataViewRowState.CurrentRows)
+        Dim Groups As New RestrictionList
+        Groups.DBFind(RestrictionList.DBFindEnum.ByID, Group.RestrictionID)
+        Dim Report As New rptCollections With {.Entity = Fund, .IsResidentOnlyReport = True, .IsNetCollections = False, .bDailySubtotals = True,
+                                               .Restrictions = Groups, .RestrictionOperator = clDatabase.SearchParameterGroup.LogicalOperationEnum.OrOperation}
+        Report.Transactions = Collections
+        Report.Title = "Collections"
+        Dim SavedCulture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Try
+            Report.Run()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = SavedCulture
+        End Try
+        Dim Lines As String() = String.Join(vbLf, Report.Document.Pages.Select(Function(Page) Page.GetText())).Split(CChar(vbLf))
+        Dim Text As String = String.Join(vbLf, Lines)
+        Assert.True(Lines.Any(Function(l) l.Contains(Yesterday.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture)) AndAlso l.Contains("$1.00")), Text)
+        Assert.True(Lines.Any(Function(l) l.Contains(Date.Today.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture)) AndAlso l.Contains("$4.00")), Text)
+    End Sub
+
     Friend Shared Iterator Function Boxes(ByVal Parent As Control) As IEnumerable(Of CheckBox)
         For Each c As Control In Parent.Controls
             If TypeOf c Is CheckBox Then Yield DirectCast(c, CheckBox)
