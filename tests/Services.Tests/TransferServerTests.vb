@@ -54,7 +54,11 @@ Partial Public Class LockdownServiceTests
                     Assert.EndsWith("_Full.bak", Zip.Entries.Single().Name)
                 End Using
                 Dim Uploaded As New AutoOffsiteBackupList
-                Uploaded.DBFind(True, AutoOffsiteBackupList.DBFindEnum.ByBackupStatus, AutoOffsiteBackup.BackupStatuses.Completed)
+                ' The service saves the Completed status only after the server has answered the last chunk.
+                Assert.True(WaitFor(Function()
+                                        Uploaded.DBFind(True, AutoOffsiteBackupList.DBFindEnum.ByBackupStatus, AutoOffsiteBackup.BackupStatuses.Completed)
+                                        Return Uploaded.Count > 0
+                                    End Function))
                 Assert.Equal(Path.GetFileNameWithoutExtension(Sent().Name) & ".bak", Uploaded.Cast(Of AutoOffsiteBackup).Single().FileName)
                 _Fixture.LogIn()
                 Assert.Equal(Date.Today.AddDays(7), Globals.GlobalSettings.UserOptions.NextFullBackup.Date)
