@@ -685,8 +685,8 @@ Public Class rptAuthorizeForm
             sName = sName + " " + _Resident.SurName
         End If
         Dim sNewText As String
-        Dim sFacility As String = ""
-        If GlobalSettings.Site.GetPrimaryContact() IsNot Nothing Then sFacility = GlobalSettings.Site.GetPrimaryContact().DisplayName.Trim()
+        Dim PrimaryContact As Contact = GlobalSettings.Site.GetPrimaryContact()
+        Dim sFacility As String = If(PrimaryContact Is Nothing, "", PrimaryContact.DisplayName.Trim())
         ' The template reads "I, _._, hereby authorize the _._ ...", so splitting on "_" gives
         ' seven pieces whose odd indices are the "." between markers. Pieces 0, 2, 4 and 6 are
         ' kept, and the name and facility take the place of 1, 3 and 5.

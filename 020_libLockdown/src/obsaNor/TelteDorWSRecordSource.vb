@@ -38,25 +38,25 @@ Namespace Global.libLockdown
                         ' that inmate is logged by account id and skipped, and the rest still import.
                         Try
                             Dim currentResi As New ArrayList()
-                            currentResi.Add(FieldText(resi.AccountId))
-                            currentResi.Add(FieldText(resi.BookingId))
-                            currentResi.Add(FieldText(resi.IsActive))
-                            currentResi.Add(FieldText(resi.Balance))
-                            currentResi.Add(FieldText(resi.FirstName))
-                            currentResi.Add(FieldText(resi.MiddleName))
-                            currentResi.Add(FieldText(resi.LastName))
-                            currentResi.Add(FieldText(resi.Location))
-                            currentResi.Add(FieldText(resi.DOB))
-                            currentResi.Add(FieldText(resi.Race))
-                            currentResi.Add(FieldText(resi.Gender))
-                            currentResi.Add(FieldText(resi.Address1))
-                            currentResi.Add(FieldText(resi.City))
-                            currentResi.Add(FieldText(resi.State))
-                            currentResi.Add(FieldText(resi.Zip))
-                            currentResi.Add(FieldText(resi.Phone))
-                            currentResi.Add(FieldText(resi.PIN))
-                            currentResi.Add(FieldText(resi.DateArrived))
-                            currentResi.Add(FieldText(resi.InmateId))
+                            currentResi.Add(Convert.ToString(resi.AccountId))
+                            currentResi.Add(Convert.ToString(resi.BookingId))
+                            currentResi.Add(Convert.ToString(resi.IsActive))
+                            currentResi.Add(Convert.ToString(resi.Balance))
+                            currentResi.Add(Convert.ToString(resi.FirstName))
+                            currentResi.Add(Convert.ToString(resi.MiddleName))
+                            currentResi.Add(Convert.ToString(resi.LastName))
+                            currentResi.Add(Convert.ToString(resi.Location))
+                            currentResi.Add(Convert.ToString(resi.DOB))
+                            currentResi.Add(Convert.ToString(resi.Race))
+                            currentResi.Add(Convert.ToString(resi.Gender))
+                            currentResi.Add(Convert.ToString(resi.Address1))
+                            currentResi.Add(Convert.ToString(resi.City))
+                            currentResi.Add(Convert.ToString(resi.State))
+                            currentResi.Add(Convert.ToString(resi.Zip))
+                            currentResi.Add(Convert.ToString(resi.Phone))
+                            currentResi.Add(Convert.ToString(resi.PIN))
+                            currentResi.Add(Convert.ToString(resi.DateArrived))
+                            currentResi.Add(Convert.ToString(resi.InmateId))
 
                             outList.Add(New libLockdown.GenericImport.UnparsedRecord(currentResi.ToArray(GetType(String))))
                         Catch ex As Exception
@@ -93,13 +93,6 @@ Namespace Global.libLockdown
                 Call modMisc.EventLogEntry(Me.GetType, "TelteDor Resident Import: " & ex.ToString, EventLogType.Error)
             End Try
             Return outList
-        End Function
-
-        Private Function FieldText(ByVal value As Object) As String
-            If value Is Nothing Then
-                Return ""
-            End If
-            Return value.ToString
         End Function
 
     End Class
