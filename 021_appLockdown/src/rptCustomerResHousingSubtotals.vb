@@ -667,6 +667,10 @@ Public Class rptCustomerResHousingSubtotals
     Private Sub rptTransactions_ReportStart(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         ' The page counter resets here, so running the report again numbers its pages from 1.
         _iPageNumber = 0
+        _TotalAmount = 0
+        _NumOrders = 0
+        _SubTotals.Clear()
+        Me.lblTotalAmount.Text = "Total"
 
         FormatHeader(Me.ReportHeader)
         FormatPageFooter(Me.PageFooter)
