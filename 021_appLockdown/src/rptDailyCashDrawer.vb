@@ -26,7 +26,7 @@ Public Class rptDailyCashDrawer
             Return _DisplayWriteAmount
         End Get
         Set(value As Boolean)
-            _DisplayWriteAmount = False
+            _DisplayWriteAmount = value
         End Set
     End Property
     Private _DisplayAddNumbers As New Boolean
@@ -169,6 +169,7 @@ Public Class rptDailyCashDrawer
 
         NumTrans = _Transactions.Count - 1
         InitializeDailyTotals()
+        eArgs.EOF = True
         For n = iCurrentTrans To NumTrans
             If _Transactions(n) Is Nothing Then
                 'do nothing
@@ -189,7 +190,7 @@ Public Class rptDailyCashDrawer
         Next
         ' An empty list ends the data at once and clears _Transaction, so Detail_Format writes
         ' nothing.
-        If n = NumTrans OrElse _Transactions.Count = 0 Then
+        If eArgs.EOF OrElse _Transactions.Count = 0 Then
             eArgs.EOF = True
             _Transaction = Nothing
         End If
