@@ -64,6 +64,7 @@ Public Class rptDailyInvoices
     End Sub
     Private Sub rptTransactions_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         _iPageNumber = 0
+        _TotalAmount = 0
         modReports.FormatHeader(Me.ReportHeader)
         modReports.FormatPageFooter(Me.PageFooter)
         modReports.FormatPageHeader(Me.PageHeader)
@@ -111,8 +112,9 @@ Public Class rptDailyInvoices
             _CurrentDate = _CurrentDate.AddDays(1)
             eArgs.EOF = False
             ' The upper bound of 23:59:59.999 takes in invoices finalized at any time during the
-            ' day.
-            _InvoiceDetails.GetTotals("DateFinalized >= '" & _CurrentDate.Date & "' AND DateFinalized <= '" & (New Date(_CurrentDate.Year, _CurrentDate.Month, _CurrentDate.Day, 23, 59, 59, 999).ToString("MM/dd/yyyy HH:mm:ss.fff")) & "'", 0, 0, 0, _Total, 0, True, False, False)
+            ' day. Both bounds are # date literals, which the row filter reads month first
+            ' whatever the machine's culture.
+            _InvoiceDetails.GetTotals("DateFinalized >= #" & _CurrentDate.Date.ToString("MM/dd/yyyy HH:mm:ss.fff", System.Globalization.CultureInfo.InvariantCulture) & "# AND DateFinalized <= #" & (New Date(_CurrentDate.Year, _CurrentDate.Month, _CurrentDate.Day, 23, 59, 59, 999).ToString("MM/dd/yyyy HH:mm:ss.fff", System.Globalization.CultureInfo.InvariantCulture)) & "#", 0, 0, 0, _Total, 0, True, False, False)
         Else
             eArgs.EOF = True
         End If
