@@ -184,9 +184,13 @@ Public Class rptDebitCardReleases
                     ' Keeps the last 6 characters and swaps the rest for a mask, then adds a dash
                     ' at index 14 to split them. For example, "1234567812345678" becomes
                     ' "xxxx-xxxx-xx345678" and then "xxxx-xxxx-xx34-5678".
-                    sCardNumber = _DebitRelease.CardNumber.Replace(_DebitRelease.CardNumber.Substring(0, _DebitRelease.CardNumber.Length - 6), "xxxx-xxxx-xx")
+                    If _DebitRelease.CardNumber.Length > 6 Then
+                        sCardNumber = _DebitRelease.CardNumber.Replace(_DebitRelease.CardNumber.Substring(0, _DebitRelease.CardNumber.Length - 6), "xxxx-xxxx-xx")
 
-                    sCardNumber = sCardNumber.Insert(14, "-")
+                        sCardNumber = sCardNumber.Insert(14, "-")
+                    Else
+                        sCardNumber = "*" & _DebitRelease.CardNumber
+                    End If
                 Else
                     ' Get out of here since this row is invalid
                     Detail.Visible = False
