@@ -47,7 +47,7 @@ Public Class rptDepositDetails
             Return _DisplayWriteAmount
         End Get
         Set(ByVal Value As Boolean)
-            _DisplayWriteAmount = False
+            _DisplayWriteAmount = Value
         End Set
     End Property
 
