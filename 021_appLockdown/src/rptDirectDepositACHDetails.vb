@@ -12,6 +12,7 @@ Partial Public Class rptDirectDepositACHDetails
 
         lblDate.Text = _Transaction.DatePosted.ToString("MM/dd/yyyy")
         lblTransactionID.Text = _Transaction.TransactionID
+        lblAmount.Text = ""
 
         ' Revenue rows add to the grand total; disbursements subtract and print as negative.
         ' Voided rows use WriteAmount instead of ClrAmount. Other bill types leave the total
@@ -45,6 +46,9 @@ Partial Public Class rptDirectDepositACHDetails
             f = lstActiveRounds.Item(0)
             lblID.Text = f.ResidentIDString
             lblName.Text = f.Name
+        Else
+            lblID.Text = ""
+            lblName.Text = ""
         End If
 
         If Detail.Visible = True Then
