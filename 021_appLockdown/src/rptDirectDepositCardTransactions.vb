@@ -153,6 +153,8 @@ Public Class rptDirectDepositCardTransactions
                     txtACHID.Text = String.Empty
                 End If
 
+            Else
+                txtACHID.Text = String.Empty
             End If
 
             ' A void is subtracted and shown negated whatever its BillType. For example, a 25.00
