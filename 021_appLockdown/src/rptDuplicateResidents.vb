@@ -135,6 +135,7 @@ Public Class rptDuplicateResidents
 
     Private Sub Detail_Format(sender As Object, e As EventArgs) Handles Detail.Format
         lblBookingID.Text = _sResidentBookingID
+        Detail.Visible = _CurrentGroup IsNot Nothing AndAlso _CurrentGroup.Count > 1
 
         ' Only groups with two or more accounts get a subreport, and only those are counted and
         ' shaded.
