@@ -21,7 +21,7 @@ Public Class rptEMSResidentList
     Private _ResidentBalanceAmount As Int64
     Private _ResidentEMAmount As Integer
     Private _ResidentSupervisionAmount As Integer
-    Private _TotalBalanceAmount As Integer
+    Private _TotalBalanceAmount As Int64
     Private _TotalEMAmount As Integer
     Private _TotalSupervisionAmount As Integer
     Private _iPageNumber As Int64
