@@ -962,10 +962,14 @@ Public Class rptExpenseReport
         aList.DBFindByEntityAcctNumber(True, Nothing, 1000)
         aList.DBFindByEntityAcctNumber(False, Nothing, 1100)
         aList.DBFindByEntityAcctNumber(False, Nothing, 1050)
-        For Each bAccount In aList
-            _StartBalance += bAccount.Balance - _StartAcctChanges.GetBalanceChangeByID(bAccount.AccountID, bAccount.IsDebitBalance)
-            _StartBalanceCM += bAccount.Balance - _StartAcctChangesCM.GetBalanceChangeByID(bAccount.AccountID, bAccount.IsDebitBalance)
-        Next
+        _StartBalance = 0
+        _StartBalanceCM = 0
+        If _bUseStartDate Then
+            For Each bAccount In aList
+                _StartBalance += bAccount.Balance - _StartAcctChanges.GetBalanceChangeByID(bAccount.AccountID, bAccount.IsDebitBalance)
+                _StartBalanceCM += bAccount.Balance - _StartAcctChangesCM.GetBalanceChangeByID(bAccount.AccountID, bAccount.IsDebitBalance)
+            Next
+        End If
 
 
     End Sub
@@ -1017,6 +1021,8 @@ Public Class rptExpenseReport
                 If Not oEntity Is Nothing Then
                     lblDetailName.Text = oEntity.DisplayName
                     Me.Detail.Visible = True
+                Else
+                    Me.Detail.Visible = False
                 End If
             Else
                 Me.Detail.Visible = False
