@@ -970,6 +970,13 @@ Public Class rptFundSummary
 
     Private Sub rptTransactions_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
         _iPageNumber = 0
+        _TotalStart = 0
+        _TotalEnd = 0
+        _TotalCashIn = 0
+        _TotalSalesIn = 0
+        _TotalOtherIn = 0
+        _TotalResCredits = 0
+        _TotalOtherExpense = 0
         FormatHeader(ReportHeader)
         FormatPageFooter(PageFooter)
         FormatPageHeader(PageHeader)
