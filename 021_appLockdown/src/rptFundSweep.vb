@@ -595,6 +595,7 @@ Public Class rptFundSweep
     Private Sub rptTransactions_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
         ' This restarts numbering at page 1 when the report is run again.
         _iPageNumber = 0
+        _TotalAmount = 0
         Call FormatHeader(ReportHeader)
         Call FormatPageFooter(PageFooter)
         Call FormatPageHeader(PageHeader)
