@@ -35,7 +35,7 @@ Public Class rptGeneralLedger
     Dim AllEntities As FinancialEntityList
     Dim Products As New ProductList
     Dim _AccountChanges As New AccountChanges
-    Dim _StartAcctChanges As AccountChanges
+    Dim _StartAcctChanges As New AccountChanges
     Private _bShowSubAccounts As Boolean = True
     Private _bUseSinceDate As Boolean
     Public Property SinceDate As Date
@@ -155,6 +155,19 @@ Public Class rptGeneralLedger
     Private Sub rptTransactions_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
         _iPageNumber = 0
         _REAdjust = 0
+        _DBTotal = 0
+        _CRTotal = 0
+        _TypeDBTotal = 0
+        _TypeCRTotal = 0
+        _LastAcctNumber = 0
+        _LastSubAcctKey = 0
+        _LastEntityID = 0
+        _LastBankAccountID = 0
+        _LastAccountID = 0
+        _IsLastAccount = False
+        _Account = Nothing
+        _AccountEnumerator = _Accounts.GetLockedEnumerator
+        _JournalEnumerator = Nothing
         FormatHeader(Me.ReportHeader)
         FormatPageFooter(Me.PageFooter)
         FormatPageHeader(Me.PageHeader)
@@ -376,21 +389,20 @@ Public Class rptGeneralLedger
         Dim bFound As Boolean = False
         ' The _Last* fields are copied from the outgoing account before _Account moves on. Group
         ' footers format after the next row has been fetched, so footer code reads these fields to
-        ' label and total the group that just closed. When MoveNext fails at the end, the loop
-        ' body never runs, so the _Last* fields still describe the account before the final one.
+        ' label and total the group that just closed. The copy is made once, before the loop, so
+        ' at the end of the data the _Last* fields describe the final account.
+        If Not _Account Is Nothing Then
+            _IsDBAccount = _Account.IsDebitBalance
+            _LastAcctNumber = _Account.AccountNumber
+            _LastSubAcctKey = _Account.SubAccountKey
+            _LastEntityID = _Account.EntityID
+            _LastBankAccountID = _Account.BankAccountID
+            _LastAccountID = _Account.AccountID
+        End If
         While _AccountEnumerator.MoveNext And Not bFound
-            If Not _Account Is Nothing Then
-                _IsDBAccount = _Account.IsDebitBalance
-                _LastAcctNumber = _Account.AccountNumber
-                _LastSubAcctKey = _Account.SubAccountKey
-                _LastEntityID = _Account.EntityID
-                _LastBankAccountID = _Account.BankAccountID
-                _LastAccountID = _Account.AccountID
-            End If
             _Account = _AccountEnumerator.Current
             ' Accounts 1999 and 2999 are never printed, nor are the LeaveBlank and IgnoreRecords
-            ' types. Skipped rows do not reach the _Last* fields except as the outgoing account on
-            ' a later pass.
+            ' types. Skipped rows do not reach the _Last* fields.
             If Not _Account.AccountNumber = 1999 And Not _Account.AccountNumber = 2999 And Not _Account.Type = Account.AccountType.CollectCommissary And Not _Account.Type = Account.AccountType.Inventory Then
                 bFound = True
                 Exit While
@@ -431,11 +443,10 @@ Public Class rptGeneralLedger
 
     Private Sub gfSubAccount_Format(sender As Object, e As EventArgs) Handles gfSubAccount.Format
         If Not _Account Is Nothing Then
-            ' A _LastAcctNumber of 0 means no earlier account has been read. _IsLastAccount means
-            ' the data has run out, and then _Account itself is the group being closed. In every
-            ' other case _Account already holds the next row, so the _Last* values name this
-            ' group.
-            If _LastAcctNumber = 0 Or _IsLastAccount Then
+            ' A _LastAcctNumber of 0 means no earlier account has been read. In every other case
+            ' the _Last* values name this group: _Account already holds the next row, or at the
+            ' end of the data a skipped account.
+            If _LastAcctNumber = 0 Then
                 lblSubAccountName2.Text = _Accounts.GetAccountSubGroupName(_Account.AccountNumber, _Account.SubAccountKey, _Account.EntityID, _Account.BankAccountID, CashDrawers, SiteFunds, Vendors, CustomerSites, Products)
             Else
                 lblSubAccountName2.Text = _Accounts.GetAccountSubGroupName(_LastAcctNumber, _LastSubAcctKey, _LastEntityID, _LastBankAccountID, CashDrawers, SiteFunds, Vendors, CustomerSites, Products)
@@ -588,7 +599,7 @@ Public Class rptGeneralLedger
 
         acct = _Account
         If Not acct Is Nothing Then
-            ' _StartAcctChanges exists only when UseStartDate was True at report start.
+            ' _StartAcctChanges holds loaded changes only when UseStartDate was True at report start.
             _ResidentStartBalance = acct.Balance - _StartAcctChanges.GetBalanceChangeByID(acct.AccountID, acct.IsDebitBalance)
             _ResidentEndBalance = acct.Balance - _AccountChanges.GetBalanceChangeByID(acct.AccountID, acct.IsDebitBalance)
             ' The end balance gets the pseudo-close adjustment, and this is the one place it is
