@@ -82,6 +82,7 @@ Public Class rptGeneric
     Private Sub rptTransactions_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         ' Resetting here makes a rerun of the report number its pages from 1 again.
         _iPageNumber = 0
+        _SplitIndex = 0
         _bFirstPassComplete = False
 
         FormatHeader(ReportHeader)
