@@ -105,7 +105,7 @@ Partial Public Class rptGiftCardSettlement
             lblID.Text = Entity.ResidentIDString
             txtName.Text = Entity.LastName.Trim & ", " & Entity.FirstName.Trim & " " & Entity.MiddleName.Trim & " " & Entity.SurName.Trim
 
-            If GlobalSettings.UserOptions.GiftCardTransactionsDepositorInfoEnabled("") Then
+            If GlobalSettings.UserOptions.GiftCardTransactionsDepositorInfoEnabled("") AndAlso _Transaction.Detail IsNot Nothing Then
                 txtDepositorInfo.Text = _Transaction.Detail.DepositorName.Trim
                 txtAddressInfo.Text = _Transaction.Detail.DepositorAddress.Trim
                 If _Transaction.Detail.DepositorZip.Trim <> "" Then
