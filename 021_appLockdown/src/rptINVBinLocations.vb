@@ -535,6 +535,9 @@ Public Class rptINVBinLocations
     Private Sub rptTransactions_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
         ' Resetting the counter lets a rerun number its pages from 1 again.
         _iPageNumber = 0
+        If _Products IsNot Nothing Then
+            _ProductEnumerator = _Products.GetEnumerator
+        End If
         Call FormatHeader(ReportHeader)
         Call FormatPageFooter(PageFooter)
         Call FormatPageHeader(PageHeader)
@@ -577,6 +580,9 @@ Public Class rptINVBinLocations
             lblCode.Text = _Product.OrderCode
             lblProduct.Text = _Product.ShortDescription
             lblLocation.Text = _InvProduct.DisplayBinLocation
+            Detail.Visible = True
+        Else
+            Detail.Visible = False
         End If
     End Sub
 
