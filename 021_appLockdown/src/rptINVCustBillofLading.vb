@@ -94,6 +94,7 @@ Public Class rptINVCustBillofLading
 
 	Private Sub rptTransactions_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.ReportStart
 		_NumOrders = 0
+		_TotalAmount = 0
 		_iPageNumber = 0
         FormatHeader(ReportHeader)
         FormatPageFooter(PageFooter)
@@ -122,7 +123,7 @@ Public Class rptINVCustBillofLading
 	Private Sub ReportHeader_Format(ByVal sender As Object, ByVal e As EventArgs) Handles ReportHeader.Format
         lblTitle.Text = _sTitle
         lblCustomerName.Text = Me.CustomerName
-        If Me.SubTitle.Length > 0 Then
+        If Not String.IsNullOrEmpty(Me.SubTitle) Then
             lblSubTitle.Text = Me.SubTitle
             lblSubTitle.Visible = True
         Else
@@ -157,6 +158,8 @@ Public Class rptINVCustBillofLading
 						picResident.Image = New System.Drawing.Bitmap(SharedDocument.GetDataByNameAndType(resident.BookingID & ".jpg", SharedDocument.FileTypes.PhotoFolder))
 					End If
 				End If
+			Else
+				picResident.Image = Nothing
 			End If
 		Catch ex As Exception
 			picResident.Image = New System.Drawing.Bitmap(1, 1)
