@@ -120,6 +120,11 @@ Public Class rptINVCustGroupSales
     Private Sub rptTransactions_ReportStart(sender As Object, e As EventArgs) Handles MyBase.ReportStart
         _NumOrders = 0
         _iPageNumber = 0
+        _OrderSubtotal = 0
+        _OrderResSubtotal = 0
+        _OrderTaxes = 0
+        _OrderTotal = 0
+        _OrderItemCount = 0
         FormatHeader(ReportHeader)
         FormatPageFooter(PageFooter)
         FormatPageHeader(PageHeader)
@@ -177,7 +182,7 @@ Public Class rptINVCustGroupSales
             lblItemCount.Text = lQty
 
             ' These running totals are only added to here and are shown in the report footer.
-            ' ReportStart resets only _NumOrders and the page number.
+            ' ReportStart resets them, along with _NumOrders and the page number.
             _OrderSubtotal += lSubtotal
             _OrderTaxes += lTax
             _OrderTotal += lTotal
