@@ -78,6 +78,8 @@ Public Class rptINVCustInvoices
   Private Sub rptTransactions_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
     ' Restarts numbering at page 1 each time the report runs.
     _iPageNumber = 0
+    _TotalAmount = 0
+    _TotalInvoices = 0
     FormatHeader(ReportHeader)
     FormatPageFooter(PageFooter)
     FormatPageHeader(PageHeader)
