@@ -1522,11 +1522,12 @@ Public Class rptINVCustomerInvoice
             invoice = Invoices(_iIndex)
 
             lblIsVoided.Visible = invoice.IsVoided
+            lblPayTotalLabel.Text = "Pay This Total:"
 
-            If Globals.GlobalSettings.StationConfig.AllowSharedFolders AndAlso Globals.GlobalSettings.UserOptions.InvoiceLogoPath <> "" AndAlso IsValidImage(Globals.GlobalSettings.UserOptions.InvoiceLogoPath) Then
+            If picInvoiceLogo.Image Is Nothing AndAlso Globals.GlobalSettings.StationConfig.AllowSharedFolders AndAlso Globals.GlobalSettings.UserOptions.InvoiceLogoPath <> "" AndAlso IsValidImage(Globals.GlobalSettings.UserOptions.InvoiceLogoPath) Then
                 'insert the site logo
                 picInvoiceLogo.Image = Image.FromFile(Globals.GlobalSettings.UserOptions.InvoiceLogoPath)
-            ElseIf Globals.GlobalSettings.StationConfig.AllowSharedFolders AndAlso Globals.GlobalSettings.UserOptions.InvoiceLogoPath <> "" Then
+            ElseIf picInvoiceLogo.Image Is Nothing AndAlso Globals.GlobalSettings.StationConfig.AllowSharedFolders AndAlso Globals.GlobalSettings.UserOptions.InvoiceLogoPath <> "" Then
                 Dim imageStream As Stream = SharedDocument.GetDataByNameAndTypeAndPriority(SharedDocument.GenericTemplateFileNames.InvoiceLogoImage, SharedDocument.FileTypes.GenericTemplate, Globals.GlobalSettings.UserOptions.InvoiceLogoPathPriority)
 
                 If modGeneral.IsValidImage(imageStream) Then
@@ -1534,6 +1535,8 @@ Public Class rptINVCustomerInvoice
                     ' image is in use, so imageStream must not be disposed while picInvoiceLogo
                     ' holds it.
                     picInvoiceLogo.Image = Image.FromStream(imageStream)
+                ElseIf imageStream IsNot Nothing Then
+                    imageStream.Dispose()
                 End If
             End If
 
@@ -1595,6 +1598,8 @@ Public Class rptINVCustomerInvoice
                 lblRemitAddress.Visible = False
             Else
                 lblSiteInvoice.Text = resCont.DisplayName
+                lblRemitLabel.Visible = True
+                lblRemitAddress.Visible = True
                 lblRemitAddress.Text = resCont.DisplayName _
                         & vbNewLine _
                         & resCont.DisplayMultiLineBusAddr(True, False, False)
@@ -1686,6 +1691,8 @@ Public Class rptINVCustomerInvoice
                         lblTaxAmount.Visible = False
                         lblTaxLabel.Visible = False
                     Else
+                        lblTaxAmount.Visible = True
+                        lblTaxLabel.Visible = True
                         lblTaxAmount.Text = MoneyFormat(TaxTotal)
                     End If
                     lblTotalAmount.Text = MoneyFormat(InvoiceTotal)
@@ -1768,10 +1775,10 @@ Public Class rptINVCustomerInvoice
             End If
 
             ' When configured, may grab credits with invoice information 
-            If Globals.GlobalSettings.UserOptions.CustomerInvoiceIncludesCredits Then
+            If Globals.GlobalSettings.UserOptions.CustomerInvoiceIncludesCredits AndAlso _Details.Count > 0 Then
                 ' This call passes False after the lookups above and reads
-                ' _Details(0).CustomerSiteID, so at least one detail must already be loaded for
-                ' the invoice.
+                ' _Details(0).CustomerSiteID, so it runs only when at least one detail is loaded
+                ' for the invoice.
                 _Details.DBFind(False, InventoryDetailList.DBFindEnum.ByClosureParentProductPrice, Invoices(_iIndex).InvoiceID, _Details(0).CustomerSiteID, 0)
             End If
         Else
