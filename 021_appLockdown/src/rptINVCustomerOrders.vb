@@ -593,6 +593,10 @@ Public Class rptINVCustomerOrders
     Private Sub rptTransactions_ReportStart(sender As Object, e As EventArgs) Handles MyBase.ReportStart
         ' Restarting at 0 keeps the page numbers right if the report is run again.
         _iPageNumber = 0
+        _CurrentDate = _StartDate
+        _TotalAmount = 0
+        _TotalPerDay = 0
+        _CustomerEnumerator = _Customers.GetEnumerator
 
         FormatHeader(ReportHeader)
         FormatPageFooter(PageFooter)
