@@ -111,8 +111,10 @@ Public Class rptINVCustomerPeriodInvoice
         ' shared document store using the configured priority.
         If GlobalSettings.StationConfig.AllowSharedFolders AndAlso
         GlobalSettings.UserOptions.InvoiceLogoPath("") <> "" AndAlso IsValidImage(GlobalSettings.UserOptions.InvoiceLogoPath("")) Then
-            picInvoiceLogo.Image = Image.FromFile(GlobalSettings.UserOptions.InvoiceLogoPath(""))
-        ElseIf GlobalSettings.StationConfig.AllowSharedFolders AndAlso
+            If picInvoiceLogo.Image Is Nothing Then
+                picInvoiceLogo.Image = Image.FromFile(GlobalSettings.UserOptions.InvoiceLogoPath(""))
+            End If
+        ElseIf picInvoiceLogo.Image Is Nothing AndAlso GlobalSettings.StationConfig.AllowSharedFolders AndAlso
         GlobalSettings.UserOptions.InvoiceLogoPath("") <> "" Then
             Dim sImage As Stream = SharedDocument.GetDataByNameAndTypeAndPriority(SharedDocument.GenericTemplateFileNames.InvoiceLogoImage, SharedDocument.FileTypes.GenericTemplate, GlobalSettings.UserOptions.InvoiceLogoPathPriority)
             If IsValidImage(sImage) Then
@@ -143,6 +145,8 @@ Public Class rptINVCustomerPeriodInvoice
             lblRemitAddress.Visible = False
         Else
             lblSiteInvoice.Text = RemitTo.DisplayName
+            lblRemitLabel.Visible = True
+            lblRemitAddress.Visible = True
             lblRemitAddress.Text = RemitTo.DisplayName & vbCrLf & RemitTo.DisplayMultiLineBusAddr(True, False, False)
         End If
         ' With no customer detail, tax stays hidden and wholesale totals are used.
@@ -200,7 +204,9 @@ Public Class rptINVCustomerPeriodInvoice
                             Dim ProductPrice As ProductPrice = _ProductPrices.Find(ProductPriceList.FindEnum.ByProductIDAndPriceList, tempInvoiceDetailItem.ProductID, PriceList.PriceListID)
                             ' Collect invoices are tested against the web tax flags and the web
                             ' base-price split; other invoices use the regular flags and split.
-                            If tempCustomerInvoice.Detail.IsCollect Then
+                            If ProductPrice Is Nothing Then
+                                ItemSubtotal += tempInvoiceDetailItem.ResidentPrice * tempInvoiceDetailItem.QtyOrdered
+                            ElseIf tempCustomerInvoice.Detail.IsCollect Then
                                 If ProductPrice.WebTaxable OrElse ProductPrice.WebTaxable2 OrElse ProductPrice.WebTaxable3 OrElse ProductPrice.WebTaxable4 Then
                                     ' The tax-exempt part goes straight into the subtotal. Only
                                     ' the remainder is split. For example, with price 10, exempt
@@ -247,6 +253,8 @@ Public Class rptINVCustomerPeriodInvoice
         ' Only tax-remit customers see the tax line and a tax-inclusive total. For everyone else
         ' the total due equals the subtotal.
         If bIsTaxRemit Then
+            lblTaxAmount.Visible = True
+            lblTaxLabel.Visible = True
             lblTaxAmount.Text = MoneyFormat(DetailGrandTaxTotal)
             lblTotalAmount.Text = MoneyFormat(DetailGrandTotalTotal)
         Else
@@ -263,6 +271,8 @@ Public Class rptINVCustomerPeriodInvoice
         ' credit.
         If DetailGrandTotal < 0 Then
             lblPayTotalLabel.Text = "Total Credit:"
+        Else
+            lblPayTotalLabel.Text = "Pay This Total:"
         End If
     End Sub
 
