@@ -813,6 +813,8 @@ Public Class rptINVCustomerResDetails
 
     Private Sub rptTransactions_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
         _NumOrders = 0
+        _TotalAmount = 0
+        _TotalWholesaleAmount = 0
         _iPageNumber = 0
 
         FormatHeader(Me.ReportHeader)
