@@ -204,10 +204,11 @@ Public Class rptINVCustomerResHousing
         lblPrintedByUser.Text = "Printed By: " & Globals.GlobalSettings.CurrentUser.UserName
     End Sub
     ''' <summary>
-    ''' Resets the order count and page number before a run.
+    ''' Resets the order count, total amount and page number before a run.
     ''' </summary>
     Private Sub rptTransactions_ReportStart(sender As Object, e As EventArgs) Handles MyBase.ReportStart
         _NumOrders = 0
+        _TotalAmount = 0
         _iPageNumber = 0
 
         FormatHeader(ReportHeader)
