@@ -48,8 +48,8 @@ Public Class rptINVCustomerResPickLists
             Dim dr As DataRow
             _FilterHash.Clear()
             pricelist.DBFind(ProductPriceList.DBFindEnum.ByPriceListID, _PriceListID)
-            _PickLists.Tables(0).Select("", "PickList DESC")
-            For Each dr In _PickLists.Tables(0).Rows
+            Dim sortedRows() As DataRow = _PickLists.Tables(0).Select("", "PickList DESC")
+            For Each dr In sortedRows
                 ' Each pick list gets a filter clause, e.g. products 12 and 40 give " and
                 ' (ProductID in (12, 40))", which Detail_Format appends to the resident clause.
                 _Builder.Append(" and (ProductID in (")
@@ -60,9 +60,14 @@ Public Class rptINVCustomerResPickLists
                     _Builder.Append(pp.ProductID)
                     _Builder.Append(", ")
                 Loop
-                ' Drops the trailing ", " after the last product ID.
-                _Builder = _Builder.Remove(_Builder.Length - 2, 2)
-                _Builder.Append("))")
+                ' Drops the trailing ", " after the last product ID; a pick list with no products
+                ' gets a clause that matches no row.
+                If _Builder.ToString.EndsWith(", ") Then
+                    _Builder = _Builder.Remove(_Builder.Length - 2, 2)
+                    _Builder.Append("))")
+                Else
+                    _Builder = New Text.StringBuilder(" and (ProductID <> ProductID)")
+                End If
                 ' Hashtable.Add throws on a key already present, so each PickList value may appear
                 ' only once in the table.
                 _FilterHash.Add(dr.Item("PickList"), _Builder)
@@ -70,7 +75,7 @@ Public Class rptINVCustomerResPickLists
             Next
             ' Primes the first pick list here, so FetchData fills the first group without
             ' advancing; later pick lists are advanced in FetchData.
-            _PickListEnumerator = _PickLists.Tables(0).Rows.GetEnumerator
+            _PickListEnumerator = sortedRows.GetEnumerator
             If _PickListEnumerator.MoveNext Then _PickList = CType(CType(_PickListEnumerator.Current, DataRow)("PickList"), Integer)
 
         End Set
@@ -170,6 +175,11 @@ Public Class rptINVCustomerResPickLists
         ' Reset so a second run of the same report instance numbers pages from 1 again.
         _NumOrders = 0
         _iPageNumber = 0
+        If _ResidentEnumerator IsNot Nothing Then _ResidentEnumerator.Reset()
+        If _PickListEnumerator IsNot Nothing Then
+            _PickListEnumerator.Reset()
+            If _PickListEnumerator.MoveNext Then _PickList = CType(CType(_PickListEnumerator.Current, DataRow)("PickList"), Integer)
+        End If
         FormatHeader(ReportHeader)
         FormatPageFooter(PageFooter)
         FormatPageHeader(PageHeader)
