@@ -247,6 +247,8 @@ Partial Public Class rptINVCustomerSales
 
                         If p.Count > 0 Then
                             prod = p(0)
+                        Else
+                            prod = Nothing
                         End If
 
                         If Not prod Is Nothing Then
@@ -257,7 +259,10 @@ Partial Public Class rptINVCustomerSales
                             ' LastCost comes from the product record for this transaction's
                             ' inventory.
                             ipdl.ActivateFilter("InventoryID = " & Transaction.InventoryID, "", DataViewRowState.CurrentRows)
-                            Dim inp As InventoryProduct = ipdl(0)
+                            Dim inp As InventoryProduct = Nothing
+                            If ipdl.Count > 0 Then
+                                inp = ipdl(0)
+                            End If
 
                             If Inv.ProductID = prod.ProductID Then
                                 totalQtyOrdered = Inv.QtyOrdered
@@ -285,15 +290,22 @@ Partial Public Class rptINVCustomerSales
                                     For Each kitProducts As KitProducts In kpl
 
                                         Dim kitp As Product = pl.Find(ProductList.FindEnum.ByProductID, kitProducts.PartProductID)
+                                        Dim kipdl As New InventoryProductList
+                                        kipdl.DBFind(True, InventoryProductList.DBFindEnum.ByProductID, kitProducts.PartProductID)
+                                        kipdl.ActivateFilter("InventoryID = " & Transaction.InventoryID, "", DataViewRowState.CurrentRows)
                                         ' For a kit, every component line adds quantity ordered ×
-                                        ' LastCost × component Qty; for example 2 kits, LastCost
-                                        ' 300 and a component Qty of 3 add 1800.
-                                        TotalCustomerCOGS = TotalCustomerCOGS + totalQtyOrdered * (inp.LastCost * kitProducts.Qty)
+                                        ' component LastCost × component Qty; for example 2 kits,
+                                        ' component LastCost 300 and a component Qty of 3 add 1800.
+                                        If kipdl.Count > 0 Then
+                                            TotalCustomerCOGS = TotalCustomerCOGS + totalQtyOrdered * (kipdl(0).LastCost * kitProducts.Qty)
+                                        End If
                                     Next
                                 Else
 
                                     ' For example, LastCost 250 with 4 ordered adds 1000.
-                                    TotalCustomerCOGS = TotalCustomerCOGS + (inp.LastCost * totalQtyOrdered)
+                                    If inp IsNot Nothing Then
+                                        TotalCustomerCOGS = TotalCustomerCOGS + (inp.LastCost * totalQtyOrdered)
+                                    End If
 
                                 End If
 
