@@ -63,6 +63,11 @@ Public Class rptINVGroupSales
         Next
 
         _NumOrders = 0
+        _TotalAmount = 0
+        _OrderSubtotal = 0
+        _OrderTaxes = 0
+        _OrderTotal = 0
+        _OrderItemCount = 0
         _iPageNumber = 0
 
         FormatHeader(ReportHeader)
@@ -100,7 +105,7 @@ Public Class rptINVGroupSales
 
     Private Sub ReportHeader_Format(sender As Object, e As EventArgs) Handles ReportHeader.Format
         lblTitle.Text = _sTitle
-        If SubTitle.Length > 0 Then
+        If Not String.IsNullOrEmpty(SubTitle) Then
             lblSubTitle.Text = SubTitle
             lblSubTitle.Visible = True
         Else
