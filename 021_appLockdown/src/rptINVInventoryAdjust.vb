@@ -21,9 +21,10 @@ Public Class rptINVInventoryAdjust
             ' Adjustment must be set before the report runs. FetchData reads the enumerator
             ' created here, and the report footer reads the adjustment's comment.
             _Adjustment = value
-            ' Product descriptions are looked up only among active products. The details below are
-            ' limited to this transaction's ID.
-            _Products.DBFind(True, ProductList.DBFindEnum.AllActiveProducts, 0)
+            ' Product descriptions are looked up among all products, so a product deactivated
+            ' since the adjustment still shows its description. The details below are limited to
+            ' this transaction's ID.
+            _Products.DBFind(True, ProductList.DBFindEnum.All, 0)
             _InvDetails.DBFind(True, InventoryDetailList.DBFindEnum.ByTransactionID, _Adjustment.TransactionID)
             ' Sorting by order code sets the row order of the detail band.
             _InvDetails.ActivateFilter("", "ProductOrderCode ASC", DataViewRowState.CurrentRows)
@@ -621,7 +622,7 @@ Public Class rptINVInventoryAdjust
         End If
         ' The per-page title appears only from page 2 on, where the report header's title is not
         ' printed.
-        If _iPageNumber > 0 Then lblTitlePerPage.Visible = True
+        lblTitlePerPage.Visible = (_iPageNumber > 0)
     End Sub
 
     Private Sub ReportHeader_Format(sender As Object, e As EventArgs) Handles ReportHeader.Format
