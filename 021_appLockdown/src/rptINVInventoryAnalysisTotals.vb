@@ -767,6 +767,10 @@ Public Class rptINVInventoryAnalysisTotals
     Private Sub rptINVInventoryAnalysis_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.ReportStart
         ' This restarts page numbering so a rerun counts from page one.
         _iPageNumber = 0
+        _ReceiveGrandTotal = 0
+        _SalesGrandTotal = 0
+        _AdjustGrandTotal = 0
+        _EOWGrandTotal = 0
         FormatHeader(ReportHeader)
         FormatPageFooter(PageFooter)
         FormatPageHeader(PageHeader)
@@ -846,7 +850,7 @@ Public Class rptINVInventoryAnalysisTotals
         lblCatSalesTotal.Text = MoneyFormat(lSoldTotal)
         lblCatEOWTotal.Text = MoneyFormat(lEOWTotal)
         ' Grand totals build up over every detail row and are shown only in ReportFooter.
-        ' ReportStart does not zero them, so they start at zero only in a new report instance.
+        ' ReportStart zeroes them, so each run starts from zero.
         _ReceiveGrandTotal += lReceiveTotal
         _SalesGrandTotal += lSoldTotal
         _AdjustGrandTotal += lAdjustTotal
