@@ -93,6 +93,8 @@ Public Class rptINVInventoryCountSheetExtended
 
       ' Reset so a rerun numbers pages from 1 again.
       _iPageNumber = 0
+      ' Restart the product enumerator so a rerun reads the products from the first one again.
+      If _Products IsNot Nothing Then _ProductEnumerator = _Products.GetEnumerator
 
       '11/12/2012  Added basic header settings
       ' Tag 8764
