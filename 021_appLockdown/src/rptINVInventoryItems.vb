@@ -805,6 +805,7 @@ Public Class rptINVInventoryItems
 
     Private Sub rptTransactions_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.ReportStart
         _iPageNumber = 0
+        _ProductEnumerator = _Products.GetEnumerator
         FormatHeader(ReportHeader)
         FormatPageFooter(PageFooter)
         FormatPageHeader(PageHeader)
