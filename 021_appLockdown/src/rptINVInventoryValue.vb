@@ -657,6 +657,8 @@ Public Class rptINVInventoryValue
         ' the large title is not printed.
         If _iPageNumber > 0 Then
             lblTitlePerPage.Visible = True
+        Else
+            lblTitlePerPage.Visible = False
         End If
     End Sub
 
@@ -694,14 +696,14 @@ Public Class rptINVInventoryValue
             If _UseEndDate Then
                 For Each fe In InventoryLocations
                     acct = _ProductAccounts.Find(AccountList.AccountType.INVENTORY_QTY_ONHAND, fe, Nothing, _Product.ProductID, 0, False)
-                    If acct IsNot Nothing Then iAmount = acct.Balance - _AccountChanges.GetBalanceChangeByID(acct.AccountID, acct.IsDebitBalance)
+                    If acct IsNot Nothing Then iAmount += acct.Balance - _AccountChanges.GetBalanceChangeByID(acct.AccountID, acct.IsDebitBalance)
                 Next
                 dMaxUnitCost = 0.0
                 lTotalValue = 0
                 For Each fe In _InventoryLocations
                     acct = _InventoryAssetAccts.Find(AccountList.AccountType.ASSET_INVENTORY, fe, Nothing, _Product.ProductID, 0, False)
                     If acct Is Nothing Then
-                        lTotalValue = 0
+                        ' A location without an inventory asset account adds nothing to the value.
                     Else
                         ' The balance is scaled by 100 before the changes since the end date are
                         ' taken off, e.g. a balance of 12.34 adds 1234 less those changes.
