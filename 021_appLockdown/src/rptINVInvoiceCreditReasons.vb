@@ -36,6 +36,7 @@ Public Class rptINVInvoiceCreditReasons
             _InvoiceDetails.Clear()
             _CustomerEntities.Clear()
             _CreditReasonOccurences.Clear()
+            _CreditReasonAmounts.Clear()
             For Each Invoice In _Invoices
                 _CustomerEntities.DBFind(False, CustomerEntityList.DBFindEnum.ByTransactionID, Invoice.TransactionID)
                 _InvoiceDetails.DBFind(False, InventoryDetailList.DBFindEnum.ResidentSaleDetailsByTransactionID, Invoice.TransactionID)
@@ -102,6 +103,11 @@ Public Class rptINVInvoiceCreditReasons
 
     Private Sub rptTransactions_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         _NumOrders = 0
+        _TotalAmount = 0
+        ' The footer appends its lines, so a rerun starts them empty.
+        txtCreditReasonSum.Text = ""
+        txtOccurence.Text = ""
+        txtCreditTotalAmount.Text = ""
 
         _iPageNumber = 0
         FormatHeader(Me.ReportHeader)
@@ -191,9 +197,9 @@ Public Class rptINVInvoiceCreditReasons
                     sCreditReason = sNoReason
                 End If
                 ' Adds one blank amount line per 35 characters of reason, so each amount stays
-                ' level with its reason when it wraps. Math.Round rounds halves to even: a
-                ' 40-character reason gives 1.14, so one extra line.
-                For i As Integer = 1 To CInt(Math.Round(sCreditReason.Length / 35))
+                ' level with its reason when it wraps. Integer division drops the remainder: a
+                ' 40-character reason gives one extra line.
+                For i As Integer = 1 To sCreditReason.Length \ 35
                     sCreditDollar &= vbCrLf
                 Next
 
@@ -258,7 +264,7 @@ Public Class rptINVInvoiceCreditReasons
             ' Text is appended, so the three footer boxes stay aligned line by line.
             txtCreditReasonSum.Text &= (KeyValuePair.Key.Trim() & ": " & vbCrLf)
             lPer = KeyValuePair.Key.Trim.Length
-            For i As Integer = 1 To lPer / width
+            For i As Integer = 1 To lPer \ width
                 txtOccurence.Text &= "" & vbCrLf
                 txtCreditTotalAmount.Text &= "" & vbCrLf
             Next
