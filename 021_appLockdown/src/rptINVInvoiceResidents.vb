@@ -151,6 +151,7 @@ Public Class rptINVInvoiceResidents
 
     Private Sub rptTransactions_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         _NumOrders = 0
+        _TotalAmount = 0
         _iPageNumber = 0
         FormatHeader(ReportHeader)
         FormatPageFooter(Me.PageFooter)
