@@ -110,6 +110,7 @@ Public Class rptINVInvoiceResidentsDetails
 
         ' These counters are reset so a second run of the report starts again from zero.
         _NumOrders = 0
+        _TotalAmount = 0
         _iPageNumber = 0
         FormatHeader(Me.ReportHeader)
         FormatPageFooter(Me.PageFooter)
@@ -258,6 +259,10 @@ Public Class rptINVInvoiceResidentsDetails
                             _InvoiceEnumerator = Nothing
                         End If
                     Loop
+                Else
+                    _Date = ""
+                    _SubAmount = 0
+                    _InvoiceEnumerator = Nothing
                 End If
             Else
                 eArgs.EOF = True
