@@ -49,6 +49,8 @@ Private Sub PageHeader_Format(sender As Object, e As EventArgs) Handles PageHead
     ' and the repeated title appears only from page 2.
     If (_iPageNumber > 0) Then
         lblTitlePerPage.Visible = True
+    Else
+        lblTitlePerPage.Visible = False
     End If
 End Sub
 
