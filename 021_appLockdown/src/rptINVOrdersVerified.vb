@@ -92,8 +92,9 @@ Public Class rptINVOrdersVerified
     End Sub
 
     Private Sub rptTransactions_ReportStart(sender As Object, e As EventArgs) Handles MyBase.ReportStart
-        ' _NumOrders and the page counter start again from zero on each run.
+        ' The order count, the verified total and the page counter start again from zero on each run.
         _NumOrders = 0
+        _TotalVerified = 0
         _iPageNumber = 0
         FormatHeader(Me.ReportHeader)
         FormatPageFooter(Me.PageFooter)
