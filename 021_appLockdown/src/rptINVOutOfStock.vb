@@ -612,11 +612,12 @@ Public Class rptINVOutOfStock
             sProductIDsList = _Products.BuildProductIDListForRange(_ProductsCounter, _ProductsCounter + _ProductsToUse)
 
             ' Shrink the batch until the out-of-stock price count for its product IDs is under the
-            ' limit. The divider comes from the last count. Assigning the Double quotient to an
-            ' Integer rounds to nearest even, so 7 / 2 gives 4 and 5 / 2 gives 2. The loop stops
-            ' at one product even if that product alone is over the limit.
+            ' limit. The divider comes from the last count. CInt rounds the quotient to nearest
+            ' even, so 7 / 2 gives 4 and 5 / 2 gives 2, and the batch always loses at least one
+            ' product, so 2 / 1.25 gives 1. The loop stops at one product even if that product
+            ' alone is over the limit.
             While Not CountLessThanLimit(sProductIDsList, dblDivider) AndAlso _ProductsToUse > 1
-                _ProductsToUse = _ProductsToUse / dblDivider
+                _ProductsToUse = Math.Min(_ProductsToUse - 1, CInt(_ProductsToUse / dblDivider))
                 If _ProductsToUse < 1 Then _ProductsToUse = 1
                 sProductIDsList = _Products.BuildProductIDListForRange(_ProductsCounter, _ProductsCounter + _ProductsToUse)
             End While
@@ -631,7 +632,7 @@ Public Class rptINVOutOfStock
                     bSuccess = False
                 Else
                     bSuccess = True
-                    MsgBox($"An out of memory exception occured fetching the prices for product {_Product.ShortDescription}. Please contact technical support to optimize data storage and usage. For a temporary solution you can mark this product as inacitve.", vbCritical, "Error")
+                    MsgBox($"An out of memory exception occured fetching the prices for product {_Product?.ShortDescription}. Please contact technical support to optimize data storage and usage. For a temporary solution you can mark this product as inacitve.", vbCritical, "Error")
                     Throw ex
                 End If
             Catch ex As Exception
