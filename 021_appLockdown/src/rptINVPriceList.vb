@@ -243,6 +243,9 @@ Public Class rptINVPriceList
             txtSubTitle.Visible = True
             lblTitlePerPage.Visible = True
             txtSubTitle.Location = New PointF(0.5, 0.375)
+        Else
+            txtSubTitle.Visible = False
+            lblTitlePerPage.Visible = True
         End If
 
 
