@@ -869,19 +869,21 @@ Public Class rptINVPriceListChanges
                     _count += 1
                 Next
                 ' With no changed prices the in () list would be empty, so no product filter is
-                ' built. The call returns with _ProductEnumerator still Nothing, so a later call
-                ' opens the next price list.
+                ' built. _ProductEnumerator stays Nothing, so calling again here opens the next
+                ' price list.
                 If _Prices.Count > 0 Then
                     _Products.ActivateFilter("ProductID in (" & _strProducts & ")", "OrderCode ASC", DataViewRowState.CurrentRows)
                     If _Products.Count > 0 Then
                         _ProductEnumerator = _Products.GetLockedEnumerator
                     Else
                         _Products.DeactivateFilter()
+                        rptINVPriceListChanges_FetchData(sender, eArgs)
                         Exit Sub
                     End If
                     _Products.DeactivateFilter()
                 Else
                     _Prices.DeactivateFilter()
+                    rptINVPriceListChanges_FetchData(sender, eArgs)
                     Exit Sub
                 End If
 
@@ -921,20 +923,22 @@ Public Class rptINVPriceListChanges
                     End If
                     _count += 1
                 Next
-                ' If the next list has no changed prices or no matching products, this returns
-                ' with the old, exhausted enumerator still set. The next call then lands here
-                ' again and moves on to the following list.
+                ' If the next list has no changed prices or no matching products, the old,
+                ' exhausted enumerator stays set, so calling again here lands in this branch
+                ' and moves on to the following list.
                 If _Prices.Count > 0 Then
                     _Products.ActivateFilter("ProductID in (" & _strProducts & ")", "OrderCode ASC", DataViewRowState.CurrentRows)
                     If _Products.Count > 0 Then
                         _ProductEnumerator = _Products.GetLockedEnumerator
                     Else
                         _Products.DeactivateFilter()
+                        rptINVPriceListChanges_FetchData(sender, eArgs)
                         Exit Sub
                     End If
                     _Products.DeactivateFilter()
                 Else
                     _Prices.DeactivateFilter()
+                    rptINVPriceListChanges_FetchData(sender, eArgs)
                     Exit Sub
                 End If
 
