@@ -784,6 +784,8 @@ Public Class rptINVProductCompare
             Throw New Exception("Product 1 not specified")
         End If
         _InvoiceDetails.ActivateFilter(sFilter, "", System.Data.DataViewRowState.CurrentRows)
+        ' With no invoices in the period the detail formats once with no invoice read yet.
+        If _LastInvoice IsNot Nothing Then lblDate.Text = _LastInvoice.DateFinalized.ToShortDateString
         For Each oinvoicedetail As InvoiceDetail In _InvoiceDetails
             ' ElseIf means a detail lands in one column only. If two slots hold the same product,
             ' its amount goes to the earlier slot.
