@@ -451,6 +451,14 @@ Public Class rptINVProductSaleCommission
         _TotalCommissionExemptNonCollect = 0
         _TotalTaxCollectedSeparatelyCollect = 0
         _TotalTaxCollectedSeparatelyNonCollect = 0
+        _TotalTax1SalesNonCollect = 0
+        _TotalTax2SalesNonCollect = 0
+        _TotalTax3SalesNonCollect = 0
+        _TotalTax4SalesNonCollect = 0
+        _TotalTax1SalesCollect = 0
+        _TotalTax2SalesCollect = 0
+        _TotalTax3SalesCollect = 0
+        _TotalTax4SalesCollect = 0
 
     End Sub
 
