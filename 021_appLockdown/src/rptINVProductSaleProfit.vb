@@ -207,9 +207,10 @@ Public Class rptINVProductSaleProfit
             While NotSuccess = False
                 Dim ProductIDs As String = _Products.BuildProductIDListForRange(_ProductsCounter, _ProductsCounter + _ProductsToUse)
                 ' Halve the batch until the detail count fits the limit, never going below one
-                ' product. Integer assignment rounds half to even, so 5 becomes 2 and 3 becomes 2.
+                ' product. CInt rounds half to even, so 5 becomes 2 and 3 becomes 2, and the batch
+                ' always loses at least one product, so 2 over 1.25 becomes 1.
                 While _InventoryDetails.CountLessThanLimit(ProductIDs, _TransactionIDs, previousdivider) = False And _ProductsToUse > 1
-                    _ProductsToUse = _ProductsToUse / previousdivider
+                    _ProductsToUse = Math.Min(_ProductsToUse - 1, CInt(_ProductsToUse / previousdivider))
                     If _ProductsToUse < 1 Then _ProductsToUse = 1
                     System.Diagnostics.Debug.WriteLine("Cutting products to use to " & _ProductsToUse)
                     ProductIDs = _Products.BuildProductIDListForRange(_ProductsCounter, _ProductsCounter + _ProductsToUse)
@@ -226,7 +227,7 @@ Public Class rptINVProductSaleProfit
                         NotSuccess = False
                     Else
                         NotSuccess = True
-                        MsgBox(String.Format("An out of memory exception occured fetching the inventory details for product {0}. Please run for a smaller date range.", _Product.ShortDescription), MsgBoxStyle.Critical, "Error")
+                        MsgBox(String.Format("An out of memory exception occured fetching the inventory details for product {0}. Please run for a smaller date range.", ProductIDs), MsgBoxStyle.Critical, "Error")
                         Throw ex
                     End If
                 Catch ex As Exception
@@ -1032,8 +1033,8 @@ Public Class rptINVProductSaleProfit
         FormatPageHeader(PageHeader)
 
         'Go out and find the accounts to mess with:
-        _ProductAccounts.Clear()
-        _ProductAccountsNOFILT.Clear()
+        _ProductAccounts = New AccountList
+        _ProductAccountsNOFILT = New AccountList
 
         For Each ent In _InventoryLocations
             _ProductAccounts.DBFindInventoryAccounts(False, 0, ent.EntityID)
