@@ -160,6 +160,7 @@ Public Class rptINVProductSales
 
     Private Sub rptTransactions_ReportStart(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         _iPageNumber = 0
+        _ProductEnumerator = _Products.GetLockedEnumerator
 
         Call modReports.FormatHeader(ReportHeader)
         Call modReports.FormatPageFooter(PageFooter)
