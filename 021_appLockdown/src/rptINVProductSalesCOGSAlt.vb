@@ -383,6 +383,7 @@ Public Class rptINVProductSalesCOGSAlt
                                 ' add no separate tax.
                                 If _IndInventoryDetail.DateOrdered > GlobalSettings.UserOptions.Version5UpgradeDate Then
                                     dgTotalSalesAmount += _IndInventoryDetail.UnitOrderTotalAmount
+                                    _CustomerTotals(CustomerEntity.EntityID) += _IndInventoryDetail.UnitOrderTotalAmount
                                 Else
                                     dgTotalSalesAmount += _IndInventoryDetail.ResidentSubTotalAmount
                                     _TotalTaxCollectedSeparately += _IndInventoryDetail.ResidentTaxAmount
@@ -393,9 +394,7 @@ Public Class rptINVProductSalesCOGSAlt
                     ' Keyed by customer EntityID and kept across every product. The footer reads
                     ' one entry per customer.
                     If Not _CustomerTotals.ContainsKey(CustomerEntity.EntityID) Then
-                        _CustomerTotals.Add(CustomerEntity.EntityID, dgTotalSalesAmount)
-                    Else
-                        _CustomerTotals(CustomerEntity.EntityID) += _IndInventoryDetail.UnitOrderTotalAmount
+                        _CustomerTotals.Add(CustomerEntity.EntityID, 0)
                     End If
                 Next
             Next
@@ -634,7 +633,7 @@ Public Class rptINVProductSalesCOGSAlt
 
         ' The gross and tax lines appear only in mobile mode with ShowLastCost and at most one
         ' customer. A count of zero also passes.
-        If _ShowLastCost AndAlso _Customers.Count < 2 AndAlso GlobalSettings.UserOptions.HandheldEnable = True Then 'Only show Gross Sales - Tax when a single customer on printed on report and when it is a mobile inventory tracking report
+        If _ShowLastCost AndAlso GlobalSettings.UserOptions.HandheldEnable = True AndAlso _Customers.Count < 2 Then 'Only show Gross Sales - Tax when a single customer on printed on report and when it is a mobile inventory tracking report
             For Each customer As FinancialEntity In _Customers
                 customerDetail = _CustomerDetails.Find(customer.EntityID)
                 LpriceList.DBFind(PriceListList.DBFindEnum.ByID, customerDetail.PriceListID)
