@@ -676,6 +676,8 @@ Public Class rptINVProducts
         ' The page header formats before the page footer, so it sees 0 only on the first page. For
         ' example, page 1 header sees 0 and its footer sets 1, then page 2 header sees 1.
         _iPageNumber = 0
+        ' A fresh enumerator lets the report run again without setting Products again.
+        If _Products IsNot Nothing Then Products = _Products
         FormatHeader(ReportHeader)
         FormatPageFooter(PageFooter)
         FormatPageHeader(PageHeader)
@@ -703,7 +705,7 @@ Public Class rptINVProducts
         lblTitle.Text = _sTitle
 
         ' SubTitle must be assigned before the report runs. An empty string hides the subtitle.
-        If SubTitle.Length > 0 Then
+        If Not String.IsNullOrEmpty(SubTitle) Then
             lblSubTitle.Text = SubTitle
             lblSubTitle.Visible = True
         Else
