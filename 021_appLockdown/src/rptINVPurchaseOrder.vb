@@ -901,14 +901,14 @@ Public Class rptINVPurchaseOrder
                 ' lblPricePrecise in place of lblPrice.
                 If sTemp <> "0" Or lblPrice.Text.Substring(lblPrice.Text.Length - 2, 1) <> "0" Then
                     lblPricePrecise.Text = MoneyFormatExtended(dblPrice)
-                    lblPricePrecise.Visible = True
+                    lblPricePrecise.Visible = _DisplayVendorPrice
                     lblPrice.Visible = False
                 Else
                     ' CLng rounds to the nearest whole number, halves to even, so 2.5 becomes 2
                     ' before formatting.
                     lblPrice.Text = MoneyFormat(CLng(dblPrice))
                     lblPricePrecise.Visible = False
-                    lblPrice.Visible = True
+                    lblPrice.Visible = _DisplayVendorPrice
                 End If
 
                 lblExtendedPrice.Text = MoneyFormat(_InvDetail.UnitRcvTotalAmount)
@@ -918,6 +918,8 @@ Public Class rptINVPurchaseOrder
                 _TotalPrice += _InvDetail.UnitRcvTotalAmount
 
             Else
+                lblPricePrecise.Visible = False
+                lblPrice.Visible = _DisplayVendorPrice
                 lblPrice.Text = MoneyFormat(_InvDetail.VendorPrice)
                 ' Without a unit price, the extended amount is vendor price times units ordered,
                 ' e.g. 2.50 x 4 = 10.
