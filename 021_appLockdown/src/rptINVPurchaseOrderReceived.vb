@@ -13,9 +13,10 @@ Public Class rptINVPurchaseOrderReceived
 
 	''' <summary>
 	''' Running totals are built in Detail_Format and cleared at the end of ReportFooter_Format.
-	''' Because they are Integer, each Decimal amount added to them is rounded to a whole number.
+	''' The price total is Decimal, so the fractions of a cent left by the unit price division add
+	''' up before the footer rounds the total to the cent; the quantity total is Integer.
 	''' </summary>
-	Dim _TotalPrice As Integer
+	Dim _TotalPrice As Decimal
 	Dim _TotalQty As Integer
 
 	Dim _InvDetails As New InventoryDetailList
@@ -943,25 +944,26 @@ Public Class rptINVPurchaseOrderReceived
 
             If (_InvDetail.UnitPrice > 0) Then
                 ' The price comes from the received total divided by units received. UnitPrice
-                ' only chooses this branch. For example, 1000 over 4 units gives 250.
-                Dim UnitPrice As Decimal = _InvDetail.UnitRcvTotalAmount / _InvDetail.UnitsReceived
+                ' chooses this branch and stands in when no units are received yet. For example,
+                ' 1000 over 4 units gives 250.
+                Dim UnitPrice As Decimal = If(_InvDetail.UnitsReceived <> 0, _InvDetail.UnitRcvTotalAmount / _InvDetail.UnitsReceived, CDec(_InvDetail.UnitPrice))
                 lblPrice.Text = MoneyFormatExtended(UnitPrice)
                 ' Assumes the formatted text has at least two characters. If either of its last
                 ' two characters is not "0", the extended-precision label is shown instead.
                 If (lblPrice.Text.Substring(lblPrice.Text.Length - 1, 1) <> "0") Or (lblPrice.Text.Substring(lblPrice.Text.Length - 2, 1) <> "0") Then
                     lblPricePrecise.Text = MoneyFormatExtended(UnitPrice)
-                    lblPricePrecise.Visible = True
+                    lblPricePrecise.Visible = _DisplayVendorPrice
                     lblPrice.Visible = False
                 Else
-                    ' CLng rounds to the nearest whole number, and a value ending in .5 goes to
-                    ' the even neighbour.
-                    lblPrice.Text = MoneyFormat(CLng(UnitPrice))
+                    ' The price has at most cents here, so it prints in the normal money format.
+                    lblPrice.Text = MoneyFormat(UnitPrice)
                     lblPricePrecise.Visible = False
-                    lblPrice.Visible = True
+                    lblPrice.Visible = _DisplayVendorPrice
                 End If
-                lblExtendedPrice.Text = MoneyFormat(CLng(UnitPrice * _InvDetail.UnitsReceived))
+                lblExtendedPrice.Text = MoneyFormat(UnitPrice * _InvDetail.UnitsReceived)
                 _TotalPrice += UnitPrice * _InvDetail.UnitsReceived
             Else
+                lblPricePrecise.Visible = False
                 lblPrice.Text = MoneyFormat(_InvDetail.VendorPrice)
                 lblExtendedPrice.Text = MoneyFormat(_InvDetail.VendorPrice * _InvDetail.UnitsReceived)
                 _TotalPrice += _InvDetail.VendorPrice * _InvDetail.UnitsReceived
