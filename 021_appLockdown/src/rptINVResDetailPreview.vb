@@ -33,10 +33,10 @@ Public Class rptINVResDetailPreview
 	End Sub
 
 	''' <summary>
-	''' Only the order count and page number are reset here; the grand total keeps whatever was
-	''' added during formatting.
+	''' The grand total, order count and page number are reset here.
 	''' </summary>
 	Private Sub rptTransactions_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
+		_TotalAmount = 0
 		_NumOrders = 0
 		_iPageNumber = 0
 
