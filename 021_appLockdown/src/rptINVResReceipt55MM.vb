@@ -164,12 +164,15 @@ Public Class rptINVResReceipt55MM
         If _InvoiceDetailEnumerator.MoveNext Then
             _InvoiceDetail = _InvoiceDetailEnumerator.Current
         Else
-            'This customer has no more detail lines to show
-            If _ResidentEnumerator.MoveNext Then
+            'This customer has no more detail lines to show; residents without lines are passed over
+            Dim bFound As Boolean = False
+            Do While Not bFound AndAlso _ResidentEnumerator.MoveNext
                 _Resident = _ResidentEnumerator.Current
-                InvoiceDetails.ActivateFilter("OrderEntityID = " & _Resident.EntityID, "DateFinalized ASC, ProductOrderCode ASC", DataViewRowState.CurrentRows)
+                InvoiceDetails.ActivateFilter("OrderEntityID = " & _Resident.EntityID, If(Invoice.IsHandheld, "HHReceiptNumber ASC, ProductOrderCode ASC", "DateFinalized ASC, ProductOrderCode ASC"), DataViewRowState.CurrentRows)
                 _InvoiceDetailEnumerator = InvoiceDetails.GetEnumerator
-                _InvoiceDetailEnumerator.MoveNext()
+                bFound = _InvoiceDetailEnumerator.MoveNext()
+            Loop
+            If bFound Then
                 _InvoiceDetail = _InvoiceDetailEnumerator.Current
             Else
                 eArgs.EOF = True
