@@ -1235,10 +1235,10 @@ Public Class rptINVResReceiptHandheld
                     'Indigent:  Need to add in taxes due to TaxFree = True
                     _GroupSubtotal += _InvoiceDetail.QtyShipped * _InvoiceDetail.ResidentPrice
                     'Rounding changed to accounting.
-                    _GroupTaxes += modGeneral.MoneyRounding(_InvoiceDetail.ResidentPrice * _InvoiceDetail.TaxRatePercent)
-                    ' Example: quantity 2, price 150 and rate 0.08 add 300 to the subtotal, 12 to
-                    ' the taxes and 312 to the total.
-                    _GroupTotal += modGeneral.MoneyRounding(_InvoiceDetail.QtyShipped * _InvoiceDetail.ResidentPrice + _InvoiceDetail.ResidentPrice * _InvoiceDetail.TaxRatePercent)
+                    _GroupTaxes += modGeneral.MoneyRounding(_InvoiceDetail.QtyShipped * _InvoiceDetail.ResidentPrice * _InvoiceDetail.TaxRatePercent)
+                    ' Example: quantity 2, price 150 and rate 0.08 add 300 to the subtotal, 24 to
+                    ' the taxes and 324 to the total.
+                    _GroupTotal += modGeneral.MoneyRounding(_InvoiceDetail.QtyShipped * _InvoiceDetail.ResidentPrice + _InvoiceDetail.QtyShipped * _InvoiceDetail.ResidentPrice * _InvoiceDetail.TaxRatePercent)
                 End If
             End If
         End If
@@ -1434,7 +1434,7 @@ Public Class rptINVResReceiptHandheld
     End Sub
 
     Private Sub rptINVResidentReceipt_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportEnd
-        _Residents.DeactivateFilter()
+        InvoiceDetails.DeactivateFilter()
     End Sub
 
     Private Sub PageHeader_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageHeader.Format
