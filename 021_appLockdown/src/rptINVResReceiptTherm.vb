@@ -150,11 +150,18 @@ Public Class rptINVResReceiptTherm
         If _InvoiceDetailEnumerator.MoveNext Then
             _InvoiceDetail = _InvoiceDetailEnumerator.Current
         Else
-            If _ResidentEnumerator.MoveNext Then
+            Dim bFound As Boolean = False
+            Do While Not bFound AndAlso _ResidentEnumerator.MoveNext
                 _Resident = _ResidentEnumerator.Current
-                InvoiceDetails.ActivateFilter(String.Format("OrderEntityID = {0}", _Resident.EntityID), "DateFinalized ASC, ProductOrderCode ASC", DataViewRowState.CurrentRows)
+                If Invoice.IsHandheld Then
+                    InvoiceDetails.ActivateFilter(String.Format("OrderEntityID = {0}", _Resident.EntityID), "HHReceiptNumber ASC, ProductOrderCode ASC", DataViewRowState.CurrentRows)
+                Else
+                    InvoiceDetails.ActivateFilter(String.Format("OrderEntityID = {0}", _Resident.EntityID), "DateFinalized ASC, ProductOrderCode ASC", DataViewRowState.CurrentRows)
+                End If
                 _InvoiceDetailEnumerator = InvoiceDetails.GetEnumerator
-                _InvoiceDetailEnumerator.MoveNext()
+                bFound = _InvoiceDetailEnumerator.MoveNext()
+            Loop
+            If bFound Then
                 _InvoiceDetail = _InvoiceDetailEnumerator.Current
             Else
                 eArgs.EOF = True
