@@ -728,6 +728,7 @@ Public Class rptINVResidentDetails
         ' numbers.
         _NumOrders = 0
         _iPageNumber = 0
+        _TotalAmount = 0
 
         FormatHeader(ReportHeader)
         FormatPageFooter(PageFooter)
