@@ -777,6 +777,8 @@ Public Class rptINVResidentReceipt
                 ' half-inch column.
                 If _InvoiceDetail.ProductOrderCode.Length > 5 Then
                     lblCode.Font = New Drawing.Font("Arial", 10, Drawing.FontStyle.Bold)
+                Else
+                    lblCode.Font = New Drawing.Font("Arial", 12, Drawing.FontStyle.Bold)
                 End If
 
                 '>>> Product
@@ -838,16 +840,21 @@ Public Class rptINVResidentReceipt
         If _InvoiceDetailEnumerator.MoveNext = True Then
             _InvoiceDetail = _InvoiceDetailEnumerator.Current
         Else
-            ' When the current resident's details run out, we move on to the next resident and
-            ' take that resident's first detail in the same fetch.
-            If _ResidentEnumerator.MoveNext = True Then
+            ' When the current resident's details run out, we move on to the next resident that
+            ' has details and take that resident's first detail in the same fetch.
+            Dim FoundDetail As Boolean = False
+            Do While _ResidentEnumerator.MoveNext = True
                 _Resident = _ResidentEnumerator.Current
                 InvoiceDetails.ActivateFilter("OrderEntityID = " & _Resident.EntityID,
                                               "DateFinalized ASC, ProductOrderCode ASC", DataViewRowState.CurrentRows)
                 _InvoiceDetailEnumerator = InvoiceDetails.GetEnumerator
-                _InvoiceDetailEnumerator.MoveNext()
-                _InvoiceDetail = _InvoiceDetailEnumerator.Current
-            Else
+                If _InvoiceDetailEnumerator.MoveNext = True Then
+                    _InvoiceDetail = _InvoiceDetailEnumerator.Current
+                    FoundDetail = True
+                    Exit Do
+                End If
+            Loop
+            If FoundDetail = False Then
                 eArgs.EOF = True
                 Exit Sub
             End If
