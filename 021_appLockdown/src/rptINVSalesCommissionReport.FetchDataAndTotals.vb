@@ -484,7 +484,9 @@ Partial Public Class rptINVSalesCommissionReport
         ' the row adds nothing to the totals.
         If Message.Length > 0 Then
             If IsProductsReport Then
+                txtCode.Text = _Product.OrderCode
                 txtProduct.Text = Message
+                txtQty.Text = "0"
             Else
                 txtCustomerName.Text = Message
             End If
