@@ -54,9 +54,7 @@ Partial Public Class rptINVSalesCommissionReport
     End Class
 
     ''' <summary>
-    ''' Adds one row into the running report totals. Long row values go into Int32 totals, so a sum
-    ''' beyond Int32 range raises an overflow that the Catch absorbs, and the fields after that
-    ''' point are not added for this row.
+    ''' Adds one row into the running report totals. Long row values go into Long totals.
     ''' </summary>
     Private Sub StoreTotals(data As DetailData)
         Try
@@ -114,13 +112,13 @@ Partial Public Class rptINVSalesCommissionReport
 
     Private Sub ReportFooter1_Format(sender As Object, e As EventArgs) Handles ReportFooter1.Format
 
-        Dim TotalTax1 As Integer
-        Dim TotalTax2 As Integer
-        Dim TotalTax3 As Integer
-        Dim TotalTax4 As Integer
-        Dim TotalTaxableSales As Integer
+        Dim TotalTax1 As Long
+        Dim TotalTax2 As Long
+        Dim TotalTax3 As Long
+        Dim TotalTax4 As Long
+        Dim TotalTaxableSales As Long
 
-        Dim TotalCommissionable As Integer
+        Dim TotalCommissionable As Long
 
         If Me.IsProductsReport Then
             ' The product report recomputes commission from the whole commissionable total times
@@ -128,11 +126,11 @@ Partial Public Class rptINVSalesCommissionReport
             Me._TotalCommissionCollected = MoneyRounding(Me._TotalCommissionableUnrounded * Me._CustomerDetail.CommissionRatePercent)
         Else
             ' Other reports use the summed per-row commissions, rounded here by the Double to
-            ' Int32 conversion.
+            ' Long conversion.
             Me._TotalCommissionCollected = Me._TotalCommissionCollectedUnrounded
         End If
 
-        ' Footer figures come from the unrounded Double sums, converted to Integer once here (half
+        ' Footer figures come from the unrounded Double sums, converted to Long once here (half
         ' to even, so 2.5 gives 2 and 3.5 gives 4), not from the rounded per-row totals. Three
         ' rows of 0.4 each round to 0 each, but their unrounded total 1.2 gives 1.
         TotalTax1 = Me._TotalTax1Unrounded
@@ -159,7 +157,7 @@ Partial Public Class rptINVSalesCommissionReport
         Me.sumTaxExempt.Text = MoneyFormatShort(Me._TotalTaxExempt)
         Me.sumCommissionExempt.Text = MoneyFormatShort(Me._TotalCommissionExempt)
 
-        Dim TaxCollectedBeforeWebTaxes As Int32
+        Dim TaxCollectedBeforeWebTaxes As Long
 
         ' This adds all eight site and web taxes. For example, 10000 in sales and 725 in taxes
         ' give a gross of 9275.
@@ -171,12 +169,12 @@ Partial Public Class rptINVSalesCommissionReport
         Me.sumLeftTaxCollected.Text = MoneyFormat(TaxCollectedBeforeWebTaxes)
         Me.sumLeftGross.Text = MoneyFormat(Me._TotalGrossSales)
 
-        Dim TotalWebTax As Int32
+        Dim TotalWebTax As Long
         TotalWebTax = Me._TotalWebTax1Unrounded + Me._TotalWebTax2Unrounded + Me._TotalWebTax3Unrounded + Me._TotalWebTax4Unrounded
 
         Me.sumWebTaxCollected.Text = MoneyFormat(TotalWebTax)
 
-        Dim TotalFacilityTax As Int32
+        Dim TotalFacilityTax As Long
         TotalFacilityTax = Me._TotalTax1Unrounded + Me._TotalTax2Unrounded + Me._TotalTax3Unrounded + Me._TotalTax4Unrounded
 
         Me.sumFacilityTaxCollected.Text = MoneyFormat(TotalFacilityTax)
