@@ -194,7 +194,7 @@ Partial Public Class rptINVSalesTaxByCustomer
                 _NonCollectTableOfTransactions.Item(_Customer.EntityID) & ")", NonCollectWholesaleTaxable, 0, 0, _
                 NonCollectWholesaleExempt, True, 0, 0, False)
 
-            Call _CollectInventoryDetails.GetWholesaleTotals("ProductID = " & oProduct.ProductID & " AND Type = 5" & " AND TransactionID IN (-1" & _
+            Call _CollectInventoryDetails.GetWholesaleTotals("ProductID = " & oProduct.ProductID & " AND Type = 4" & " AND TransactionID IN (-1" & _
                 _CollectTableOfTransactions.Item(_Customer.EntityID) & ")", CollectWholesaleTaxable, 0, 0, _
                 CollectWholesaleExempt, True, 0, 0, False)
 
