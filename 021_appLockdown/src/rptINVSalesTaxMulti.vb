@@ -1538,18 +1538,17 @@ Public Class rptINVSalesTaxMulti
                                                                    0, _
                                                                    False)
 
-            ' TotalSales is included because it already holds the figures of earlier customers for
-            ' this product.
+            ' TotalSales is checked before hiding the row because it already holds the figures of
+            ' earlier customers for this product.
             If RegularPrices = 0 AndAlso _
                       CollectRegularPrices = 0 AndAlso _
-                      TotalSales = 0 AndAlso _
                       WholesalePrices = 0 AndAlso _
                       CollectWholesaleSales = 0 AndAlso _
                       RegularFullSales = 0 AndAlso _
                       RegularCollectSales = 0 AndAlso _
                       WholesaleFullSales = 0 AndAlso _
                       WholesaleCollectSales = 0 Then
-                Detail.Visible = False
+                If TotalSales = 0 Then Detail.Visible = False
             Else
                 ' A customer missing from the hash yields Nothing, which converts to 0. The price
                 ' lookup below then finds no price and the report stops.
@@ -1850,7 +1849,7 @@ Public Class rptINVSalesTaxMulti
       Dim TotalTaxable3 As Integer
       Dim TotalTaxable4 As Integer
       Dim TotalTaxableCollect As Integer
-      Dim TaxAdjustments As Integer
+      Dim TaxAdjustments As Double
       ' Each customer is totalled separately because rates and markup methods differ per customer.
       For Each PriceListCustomer As libLockdown.FinancialEntity In _Customers
         CustomerDetail = PriceListCustomer.GetCustomerDetail
@@ -2049,6 +2048,8 @@ Public Class rptINVSalesTaxMulti
       _CustomerPricesHash.Clear()
       _CollectListOfItemTax.Clear()
       _NonCollectListOfItemTax.Clear()
+      _TaxInfoList.Clear()
+      _CollectTaxInfoList.Clear()
     End Sub
 
     ''' <summary>
