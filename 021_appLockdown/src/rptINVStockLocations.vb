@@ -98,10 +98,14 @@ Partial Public Class rptINVStockLocations
     End Sub
 
     Private Sub Detail_Format(sender As Object, e As EventArgs) Handles Detail.Format
-        If Not _Product Is Nothing And Not _InvProduct Is Nothing Then
+        If Not _Product Is Nothing Then
             lblCode.Text = _Product.OrderCode
             lblProduct.Text = _Product.ShortDescription
-            lblLocation.Text = _InvProduct.StockLocation
+            If Not _InvProduct Is Nothing Then
+                lblLocation.Text = _InvProduct.StockLocation
+            Else
+                lblLocation.Text = ""
+            End If
         End If
     End Sub
 
