@@ -204,7 +204,7 @@ Public Class rptINVUnverifiedOrderDetails
       invDetails.ActivateFilter("", "ProductOrderCode ASC, PurchaseName ASC", DataViewRowState.CurrentRows)
 
       For Each invDetail In invDetails
-        If invDetail.QtyOrdered > 0 Then
+        If invDetail.QtyOrdered - invDetail.QtyShipped > 0 Then
           'there are items to print
           shipAll = False
         End If
