@@ -183,7 +183,7 @@ Public Class rptINVVendorPriceCompare
         Dim nPrice3 As Integer = 0
         Dim nPriceToCompare As Integer = 0
 
-        ' Rows with no matching inventory product are not formatted.
+        ' Rows with no matching inventory product are hidden.
         If _Product Is Nothing = False And _InvProduct Is Nothing = False Then
 
             lblCode.Text = _Product.OrderCode
@@ -293,6 +293,8 @@ Public Class rptINVVendorPriceCompare
                 End If
             End If
 
+        Else
+            Me.Detail.Visible = False
         End If
 
     End Sub
