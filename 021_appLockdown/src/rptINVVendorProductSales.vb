@@ -129,7 +129,7 @@ Public Class rptINVVendorProductSales
         For Each Customer As FinancialEntity In _Customers
             Filter = Filter + "EntityID = " + CStr(Customer.EntityID) + " OR "
         Next
-        If Filter IsNot Nothing Then Filter = Filter.Remove(Filter.Length - 4, 4)
+        If Filter.Length > 1 Then Filter = Filter.Remove(Filter.Length - 4, 4) Else Filter = Filter + "1 = 0"
         Filter = Filter + ") And SubAccountKey = " + CStr(ProductId)
         If _Customers IsNot Nothing Then _ProductAccounts.ActivateFilter(Filter, "", DataViewRowState.CurrentRows)
     End Sub
@@ -213,7 +213,7 @@ Public Class rptINVVendorProductSales
 
         ' The per-page title starts hidden, since the report header already shows the title on the
         ' first page.
-        If _iPageNumber > 0 Then lblTitlePerPage.Visible = True
+        lblTitlePerPage.Visible = (_iPageNumber > 0)
 
     End Sub
 
@@ -337,6 +337,8 @@ Public Class rptINVVendorProductSales
             If Me._Customers IsNot Nothing And TotalChange = 0 And Not _Product.IsActive Then
                 Me.Detail.Visible = False
             End If
+        Else
+            Me.Detail.Visible = False
         End If
     End Sub
 
