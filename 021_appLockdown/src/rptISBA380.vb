@@ -831,12 +831,14 @@ Public Class rptISBA380
             .DBFindByEntityAcctNumber(False, Nothing, 1050)
         End With
 
+        If _bUseStartDate Then
         For Each itm As Account In Accounts
             ' Each item adds its balance as of StartDate, which is its current balance less the
             ' changes since then; 50000 with 12000 of later changes adds 38000. This reads
             ' _StartAcctChanges, which is created only when UseStartDate is set.
             _StartBalance += (itm.Balance - Me._StartAcctChanges.GetBalanceChangeByID(itm.AccountID, itm.IsDebitBalance))
         Next
+        End If
 
     End Sub
 
@@ -878,6 +880,8 @@ Public Class rptISBA380
                 If Not itm Is Nothing Then
                     lblDetailName.Text = itm.DisplayName
                     Me.Detail.Visible = True
+                Else
+                    Me.Detail.Visible = False
                 End If
             Else
                 Me.Detail.Visible = False 'hide if no id
