@@ -399,6 +399,7 @@ Public Class rptISBABalancing
         ' The footer increments the counter only after a page is formatted, so this is 0 while the
         ' first page's header is built. The first page always gets a header; later pages follow
         ' the user option.
+        lblDate.Text = _SinceDate.ToShortDateString()
         If _iPageNumber = 0 Then
             PageHeader.Visible = True
         Else
@@ -465,7 +466,8 @@ Public Class rptISBABalancing
             _Reconciles.DBFind(ReconcileList.DBFindEnum.AllByBankAccountID, 0, _BankAccount.BankAccountID)
             ' Sorting descending puts the most recent statement dated on or before SinceDate at
             ' index 0.
-            _Reconciles.ActivateFilter("StatementDate <= '" & Me.SinceDate & "'", "StatementDate DESC", DataViewRowState.CurrentRows)
+            _Reconciles.ActivateFilter("StatementDate <= #" & Me.SinceDate.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#", "StatementDate DESC", DataViewRowState.CurrentRows)
+            _Reconcile = Nothing
             If _Reconciles.Count > 0 Then
                 _Reconcile = _Reconciles(0)
             End If
