@@ -902,7 +902,9 @@ Public Class rptISBACar1
         _StartAcctChanges.LoadChangesByAccountID(Globals.GlobalSettings.Database, True, 0, 0)
         _StartAcctChanges.LoadChangesByAccountNumber(Globals.GlobalSettings.Database)
 
-        _Contact = Globals.GlobalSettings.Site.GetPrimaryContact
+        If _Contact Is Nothing Then
+            _Contact = Globals.GlobalSettings.Site.GetPrimaryContact
+        End If
     End Sub
 
     Private Sub PageHeader_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageHeader.Format
