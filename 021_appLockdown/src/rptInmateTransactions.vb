@@ -10,7 +10,7 @@ Public Class rptInmateTransactions
         End Get
         Set(value As TransactionList)
             _Transactions = value
-            ' The enumerator is taken when the list is assigned, not when the report starts.
+            ' The enumerator is taken when the list is assigned, and again each time the report starts.
             _TransactionEnumerator = _Transactions.GetLockedEnumerator()
         End Set
     End Property
@@ -58,6 +58,10 @@ Public Class rptInmateTransactions
         ' The count is reset so a rerun numbers pages from 1 again. PageFooter_Format increments
         ' it once per page.
         _iPageNumber = 0
+        _TTLAmount = 0
+        _Transaction = Nothing
+        _SecEntityPrinting = False
+        _TransactionEnumerator = _Transactions.GetLockedEnumerator()
         FormatHeader(ReportHeader)
         FormatPageFooter(PageFooter)
         FormatPageHeader(PageHeader)
