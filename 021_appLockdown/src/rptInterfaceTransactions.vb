@@ -74,8 +74,10 @@ Partial Public Class rptInterfaceTransactions
     End Sub
 
     Private Sub rptInterfaceTransactions_ReportStart(sender As Object, e As EventArgs) Handles MyBase.ReportStart
-        ' Reset so that a rerun numbers pages from 1.
+        ' Reset so that a rerun numbers pages from 1 and totals from zero.
         _iPageNumber = 0
+        _TotalAmount = 0
+        _TotalNumOfTransactions = 0
 
         FormatHeader(ReportHeader)
         FormatPageFooter(PageFooter)
