@@ -12,6 +12,7 @@ Public Class rptInvoice
     Private _PriceLists As PriceListList = New libLockdown.PriceListList
     Private _iPageNumber As Long = 0
     Private _sTitle As String = ""
+    Private _sPayTotalCaption As String = ""
 	Public Property Title() As String
 		Get
 			Return _sTitle
@@ -34,6 +35,7 @@ Public Class rptInvoice
 
     Private Sub rptTransactions_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         _iPageNumber = 0
+        If _sPayTotalCaption.Length = 0 Then _sPayTotalCaption = lblPayTotalLabel.Text
         ' Customer details and price lists are loaded once for all invoices, and Detail_Format
         ' looks each invoice up in them.
         _CustomerDetails.DBFind(CustomerDetailList.DBFindEnum.ByEntityIDList, Invoices.BuildCustomerSiteIDList)
@@ -108,6 +110,9 @@ Public Class rptInvoice
             CommentText &= "   Resident Cost: " & " " & MoneyFormat(ResidentCost) & ControlChars.NewLine
             If PriceList.IsTaxable Then
                 CommentText &= "   Resident Tax: " & " " & MoneyFormat(ResidentTaxPaid) & ControlChars.NewLine
+                lblTaxAmount.Visible = True
+                Label22.Visible = True
+                Label23.Visible = True
             Else
                 lblTaxAmount.Visible = False
                 Label22.Visible = False
@@ -134,6 +139,8 @@ Public Class rptInvoice
             lblUser.Text = " "
             If Invoice.TotalAmount < 0 Then
                 lblPayTotalLabel.Text = "Total Credit:"
+            Else
+                lblPayTotalLabel.Text = _sPayTotalCaption
             End If
         End If
     End Sub
