@@ -86,7 +86,7 @@ Partial Public Class rptInvoiceResidents
                 lblAmount.Text = MoneyFormat(TotalCost)
                 lblQty.Text = TotalOrigCost.ToString
                 _TotalAmount += TotalCost
-                _NumOrders += TotalOrigCost
+                _NumOrders += list.Count
             Else
                 Detail.Visible = False
             End If
