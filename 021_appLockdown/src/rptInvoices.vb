@@ -917,6 +917,10 @@ Public Class rptInvoices
     Private Sub rptTransactions_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
 
         _iPageNumber = 0
+        _TotalResidentSales = 0
+        _TotalResidentCredits = 0
+        _TotalWholesaleCost = 0
+        _TotalWholesaleCredits = 0
 
         FormatHeader(Me.ReportHeader)
         FormatPageFooter(Me.PageFooter)
