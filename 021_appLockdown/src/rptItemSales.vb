@@ -644,6 +644,8 @@ Public Class rptItemSales
     Private Sub rptTransactions_ReportStart(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         ' Page numbering restarts on each run so the header visibility test on page 1 holds.
         _NumOrders = 0
+        _TotalAmount = 0
+        _TotalSales = 0
         _iPageNumber = 0
         Call FormatHeader(ReportHeader)
         Call FormatPageFooter(PageFooter)
