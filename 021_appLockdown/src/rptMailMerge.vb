@@ -348,7 +348,7 @@ Public Class rptMailMerge
         RichTextControl.ReplaceField("Date", Today.Date.ToShortDateString)
         RichTextControl.ReplaceField("LongDate", Today.Date.ToLongDateString)
         RichTextControl.ReplaceField("TodayDay", Today.Date.Day)
-        RichTextControl.ReplaceField("TodayMonth", Today.Date.ToLongDateString)
+        RichTextControl.ReplaceField("TodayMonth", Today.Date.Month)
         RichTextControl.ReplaceField("TodayMonthName", GetCurrentMonthString(Today.Date))
         RichTextControl.ReplaceField("TodayYear", Today.Date.Year)
 
@@ -627,16 +627,26 @@ Public Class rptMailMerge
                         'you wouldn;t need more than one plan per resident,,,
                         'but when trying to print multiple residents, the program will try to fill all address fields of the letter with data from the last resident to be printed,
                         'and that will be added for all address alements of the letter for every resident.
+                        ' The previous resident's filter is cleared first, so the count is of the
+                        ' whole list.
+                        Me._PaymentPlans.DeactivateFilter()
                         If Me._PaymentPlans.Count > 0 Then
                             ' The plan list can hold plans for many residents. The filter narrows
                             ' it to this one, and the first match is used.
                             Me._PaymentPlans.ActivateFilter("EntityID = " & Me._Resident.EntityID, "", DataViewRowState.CurrentRows)
-                            Me._PaymentPlan = Me._PaymentPlans(0)
+                            If Me._PaymentPlans.Count > 0 Then
+                                Me._PaymentPlan = Me._PaymentPlans(0)
+                            Else
+                                Me._PaymentPlan = Nothing
+                            End If
                         Else
                             Me._PaymentPlan = Nothing
                         End If
 
                         'Verify Debt Amount
+                        ' As for the plans, the previous resident's filter is cleared before the
+                        ' counts below.
+                        Me._DebtTransactions.DeactivateFilter()
                         If (_TripLetter = False OrElse Me._DebtTransactions.Count > 0) AndAlso _PaymentAgreementForm = False Then
                             'Reset values to load new resident values...do NOT do this when dealing with the trip letters 
                             Me._DebtAmount = 0
@@ -774,6 +784,7 @@ Public Class rptMailMerge
             End If
 
             'Verify Payment Plan exists
+            Me._LastPayment = Nothing
             If Me._PaymentPlan Is Nothing = False Then
                 Dim PlanPayments As New TransactionList
                 PlanPayments.DBFind(True, TransactionList.DBFindEnum.BillPaymentsByPaymentPlanID, Me._PaymentPlan.PaymentPlanID)
