@@ -649,6 +649,8 @@ Public Class rptMoneyCounts
     Private Sub rptTransactions_ReportStart(sender As Object, e As EventArgs) Handles MyBase.ReportStart
         ' Resets the counter so a second run numbers its pages from 1 again.
         _iPageNumber = 0
+        _TotalCountAmount = 0
+        _TotalEnteredAmount = 0
 
         modReports.FormatHeader(ReportHeader)
         modReports.FormatPageFooter(PageFooter)
@@ -743,7 +745,7 @@ Public Class rptMoneyCounts
             lblCountedBy.Text = "Counted By " & user.FirstName & " " & user.LastName
             lblCountedBy.Visible = True
 
-            Detail.Height += lblCountedBy.Height
+            Detail.Height = lblCountedBy.Top + lblCountedBy.Height
         Else
             lblCountedBy.Visible = False
         End If
