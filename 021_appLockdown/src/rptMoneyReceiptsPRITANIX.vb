@@ -11,6 +11,7 @@ Public Class rptMoneyReceiptsPRITANIX
 	Private _Users As New libLockdown.UserList
 	Private _DailyTotal As Long = 0
 	Private _GrandTotal As Long = 0
+	Private _DailyDate As String = ""
 	Private _IncludeDailySubtotals As Boolean = False
 	Public Property IncludeDailySubtotals() As Boolean
 		Get
@@ -805,6 +806,8 @@ Public Class rptMoneyReceiptsPRITANIX
 	Private Sub CashReport_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
 		' Reset so that running the report again numbers its pages from 1.
 		_iPageNumber = 0
+		_DailyTotal = 0
+		_GrandTotal = 0
 		Call FormatHeader(ReportHeader)
 		Call FormatPageFooter(PageFooter)
 		Call FormatPageHeader(PageHeader)
@@ -867,7 +870,7 @@ Public Class rptMoneyReceiptsPRITANIX
     Private Sub gpDate_Footer(ByVal sender As Object, ByVal e As System.EventArgs) Handles GroupFooter1.Format
 		If _IncludeDailySubtotals And _Transaction IsNot Nothing Then
 			lblDailyTotal.Text = modGeneral.MoneyFormat(_DailyTotal)
-			lblDailyDate.Text = _Transaction.DatePosted.ToShortDateString
+			lblDailyDate.Text = _DailyDate
 			' The daily total is cleared after it is printed, so the next day's group starts from
 			' zero. The grand total is never cleared.
 			_DailyTotal = 0
@@ -911,6 +914,7 @@ Public Class rptMoneyReceiptsPRITANIX
             ' still prints correct daily and grand totals.
             _DailyTotal += _Transaction.AdjustAmount(_Entity)
             _GrandTotal += _Transaction.AdjustAmount(_Entity)
+            _DailyDate = _Transaction.DatePosted.ToShortDateString
         Else
 			Detail.Visible = False
 		End If
