@@ -84,9 +84,9 @@ Public Class rptMultiFundBalances
     ''' </summary>
     Public WriteOnly Property DisableAmount As Boolean
         Set(value As Boolean)
-            lblAmountHeader.Visible = False
-            lblAmount.Visible = False
-            lblTotalAmount.Visible = False
+            lblAmountHeader.Visible = Not value
+            lblAmount.Visible = Not value
+            lblTotalAmount.Visible = Not value
         End Set
     End Property
 
@@ -1029,10 +1029,10 @@ Public Class rptMultiFundBalances
                         _TotalAmount += mainAmount
                         _TotalAmountSecondary += savingsAmount
                     ElseIf _DebtRpt Then
-                        lblAmount.Text = modGeneral.MoneyFormat(debtAmount)
-                        lblSecondaryAmount.Text = modGeneral.MoneyFormat(total)
-                        _TotalAmount += debtAmount
-                        _TotalAmountSecondary += total
+                        lblAmount.Text = modGeneral.MoneyFormat(total)
+                        lblSecondaryAmount.Text = modGeneral.MoneyFormat(debtAmount)
+                        _TotalAmount += total
+                        _TotalAmountSecondary += debtAmount
                     Else
                         lblAmount.Text = modGeneral.MoneyFormat(total)
                         _TotalAmount += total
