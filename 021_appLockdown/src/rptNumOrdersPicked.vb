@@ -21,8 +21,8 @@ Public Class rptNumOrdersPicked
             Return _CustomerEntities
         End Get
         Set(ByVal Value As CustomerEntityList)
-            ' Set this before the report runs: FetchData reads _UserEnumerator, which is only
-            ' assigned here. The picker list is rebuilt from each entity's PickerID.
+            ' Set this before the report runs: it builds the picker list that FetchData walks.
+            ' The picker list is rebuilt from each entity's PickerID.
             _CustomerEntities = Value
             _Users.Clear()
             For Each _CustomerEntity In _CustomerEntities
@@ -538,6 +538,7 @@ Public Class rptNumOrdersPicked
         ' Reset both counters so running the same instance again starts from zero.
         _NumOrders = 0
         _iPageNumber = 0
+        _UserEnumerator = _Users.GetEnumerator
         FormatHeader(ReportHeader)
         FormatPageFooter(PageFooter)
         FormatPageHeader(PageHeader)
