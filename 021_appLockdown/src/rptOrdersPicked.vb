@@ -565,8 +565,12 @@ Public Class rptOrdersPicked
 
             lblDate.Text = _CustomerEntity.DatePicked
             lblReceipt.Text = _CustomerEntity.CustomerEntityID
-            ' Item(0) requires at least one user found for PickerID.
-            lblPicker.Text = tUsers.Item(0).UserName
+            ' Item(0) requires at least one user found for PickerID; otherwise the picker is left blank.
+            Try
+                lblPicker.Text = tUsers.Item(0).UserName
+            Catch ex As Exception
+                lblPicker.Text = ""
+            End Try
 
             ' The footer total counts only rows that had an entity.
             _NumOrders += 1
