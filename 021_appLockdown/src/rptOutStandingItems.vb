@@ -576,6 +576,7 @@ Public Class rptOutStandingItems
 
         ' Restarts page numbering each time the report runs.
         _iPageNumber = 0
+        _TotalAmount = 0
         FormatHeader(ReportHeader)
         FormatPageFooter(PageFooter)
         FormatPageHeader(PageHeader)
