@@ -113,6 +113,7 @@ Public Class rptOutstandingDebt
         lbl6090FTR.Value = 0
         lbl90180FTR.Value = 0
         lbl180FTR.Value = 0
+        _DebtArray(TotalDebtIndex) = 0
 
         ' format the report header
         FormatHeader(ReportHeader)
