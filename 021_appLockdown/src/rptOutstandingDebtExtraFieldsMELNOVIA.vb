@@ -117,8 +117,9 @@ Public Class rptOutstandingDebtExtraFieldsMELNOVIA
         lbl30FTR.Value = 0
         lbl3060FTR.Value = 0
         lbl6090FTR.Value = 0
-        lbl90180.Value = 0
-        lbl180.Value = 0
+        lbl90180FTR.Value = 0
+        lbl180FTR.Value = 0
+        _DebtArray(5) = 0
         FormatHeader(Me.ReportHeader)
         FormatPageFooter(Me.PageFooter)
         FormatPageHeader(Me.PageHeader)
