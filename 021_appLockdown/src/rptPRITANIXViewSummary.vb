@@ -72,12 +72,12 @@ Public Class rptPRITANIXViewSummary
         Call FormatPageHeader(Me.PageHeader)
         '<<FILTER
         _PRITANIXViewItems.ActivateFilter("", "DatePosted ASC", DataViewRowState.CurrentRows)
-        Dim sMonth As String = ""
+        Dim dPeriod As Date = Me._DateStart
         For Each Me._PRITANIXViewItem In Me._PRITANIXViewItems
-            If Me._PRITANIXViewItem.DatePosted.ToString("MMM") <> sMonth Then
-                sMonth = Me._PRITANIXViewItem.DatePosted.ToString("MMM")
+            Do While dPeriod <= Me._PRITANIXViewItem.DatePosted
+                dPeriod = dPeriod.AddMonths(1)
                 Me._Months += 1
-            End If
+            Loop
         Next
         Me._FilterStart = Me._DateStart
         Me._FilterEnd = Me._DateEnd
@@ -86,6 +86,8 @@ Public Class rptPRITANIXViewSummary
         If Me._Months = 1 Then
             Call GetMonthlyTotals(_DateStart, _DateEnd)
             _Months -= 1
+        Else
+            Me._FilterStart = Me._DateStart.AddDays(-1)
         End If
     End Sub
 
