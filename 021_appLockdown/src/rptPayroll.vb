@@ -582,6 +582,7 @@ Public Class rptPayroll
 
     Private Sub rptTransactions_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
         _iPageNumber = 0
+        _TotalAmount = 0
     End Sub
 
     Private Sub PageHeader_Format(sender As Object, e As EventArgs) Handles PageHeader.Format
