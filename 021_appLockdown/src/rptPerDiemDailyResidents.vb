@@ -14,6 +14,8 @@ Imports libLockdown
 
 Public Class rptPerDiemDailyResidents
 
+    Private bFirst As Boolean = False
+
     Private Sub PageFooter_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageFooter.Format
         ' The count is reset in ReportStart, and txtPageCount supplies the total after "of ".
         _iPageNumber += 1
@@ -24,6 +26,7 @@ Public Class rptPerDiemDailyResidents
 
     Private Sub rptTransactions_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         _iPageNumber = 0
+        bFirst = False
         FormatHeader(Me.ReportHeader)
         FormatPageFooter(Me.PageFooter)
         FormatPageHeader(Me.PageHeader)
@@ -76,9 +79,8 @@ Public Class rptPerDiemDailyResidents
     ''' <remarks></remarks>
     Private Sub rptTransactions_FetchData(sender As Object, eArgs As FetchEventArgs) Handles MyBase.FetchData
 
-        ' Static keeps its value between FetchData calls on this instance, so only the first call
-        ' starts at StartDate and every later call moves one day on.
-        Static bFirst As Boolean = False
+        ' bFirst keeps its value between FetchData calls and is cleared in ReportStart, so only the
+        ' first call of each run starts at StartDate and every later call moves one day on.
 
         If bFirst Then
             _CurrentDate = _CurrentDate.AddDays(1)
@@ -111,14 +113,16 @@ Public Class rptPerDiemDailyResidents
 
             _Residents.ActivateFilter(, "LastName ASC, FirstName ASC")
 
+            Dim iCount As Integer = 0
             For Each r As FinancialEntity In _Residents
                 ' Both lists get the same line break, so IDs and names stay aligned line by line.
                 ' A day with no residents still prints, with empty lists.
-                If _IDList.Length > 0 Then
+                If iCount > 0 Then
                     _IDList &= vbCrLf
                     _NameList &= vbCrLf
 
                 End If
+                iCount += 1
                 _IDList &= r.ResidentIDString
                 _NameList &= r.Name
             Next
