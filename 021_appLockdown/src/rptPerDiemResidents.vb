@@ -116,6 +116,8 @@ Public Class rptPerDiemResidents
 
         'set up the resident table
         _Residents.Clear()
+        _PerDiemList.ActivateFilter("", "DateStart ASC")
+        _PerDiemEnumerator = Nothing
 
         ' Loads each distinct resident once. Find checks the list first, so a resident with
         ' several entries triggers only one DBFind.
