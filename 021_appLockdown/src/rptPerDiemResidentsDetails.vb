@@ -817,12 +817,15 @@ Public Class rptPerDiemResidentsDetails
         _NumResidents = 0
         _TotalDays = 0
         _iPageNumber = 0
+        _Shade = False
 
         FormatHeader(ReportHeader)
         FormatPageFooter(PageFooter)
         FormatPageHeader(PageHeader)
 
         _Residents.Clear()
+        _PerDiemList.ActivateFilter("", "DateStart ASC")
+        _PerDiemEnumerator = Nothing
 
         Dim oPerDiem As PerDiem
         For Each oPerDiem In _PerDiemList
