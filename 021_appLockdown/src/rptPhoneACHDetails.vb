@@ -101,11 +101,14 @@ Public Class rptPhoneACHDetails
                 Entity = Entities(0)
                 lblID.Text = Entity.ResidentIDString
                 lblName.Text = Entity.Name
+            Else
+                lblID.Text = ""
+                lblName.Text = ""
             End If
 
             ' A reversal is shown as a negative amount. A fee reversal takes its fee from the
-            ' original transaction found by OrigTransactionID. If that original is not found, no
-            ' amount is set and nothing is added to the total.
+            ' original transaction found by OrigTransactionID. If that original is not found, the
+            ' amount is left blank and nothing is added to the total.
             If _Transaction.Type = libLockdown.Transaction.TransactionType.Reversal Then
                 Dim Reversal As libLockdown.TransactionList = New libLockdown.TransactionList
 
@@ -122,6 +125,8 @@ Public Class rptPhoneACHDetails
                         lblAmount.Text = MoneyFormat(_Transaction.ClrAmount * -1L)
                         _GrandTotal -= _Transaction.ClrAmount
                     End If
+                Else
+                    lblAmount.Text = ""
                 End If
             Else
                 If _Transaction.Detail.SubType = libLockdown.TransactionDetail.SubTypeEnum.PhoneACHFeesOnly Then
