@@ -52,6 +52,8 @@ Public Class rptPhoneUsage
         _iPageNumber = 0
         _TotalCalls = 0
         _TotalSeconds = 0
+        _HourIndex = -1
+        _MaxHourUsageSeconds = 0
 
         FormatHeader(ReportHeader)
         FormatPageFooter(PageFooter)
