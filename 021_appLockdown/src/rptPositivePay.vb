@@ -14,6 +14,7 @@ Public Class rptPositivePay
     Private _Checks As New TransactionList
     Dim _Check As Transaction
     Dim _ChecksEnumerator As TransactionList.TransactionsEnumerator
+    Dim _ChecksEnumeratorUsed As Boolean = False
     Dim _Count As Integer = 0
     Dim _FileTotal As Long = 0
 
@@ -72,8 +73,14 @@ Public Class rptPositivePay
     End Sub
 
     Private Sub CommAdj_ReportStart(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.ReportStart
-        ' Resets the counter so a rerun numbers its pages from 1.
+        ' Resets the counters so a rerun numbers its pages from 1 and prints every check again.
         _iPageNumber = 0
+        _Count = 0
+        _FileTotal = 0
+        If _ChecksEnumeratorUsed Then
+            _ChecksEnumerator = _Checks.GetLockedEnumerator
+            _ChecksEnumeratorUsed = False
+        End If
         FormatHeader(Me.ReportHeader)
         FormatPageFooter(Me.PageFooter)
         FormatPageHeader(Me.PageHeader)
@@ -155,9 +162,10 @@ Public Class rptPositivePay
     ''' <summary>
     ''' ActiveReports calls this once per detail row. EOF is set to False only while the enumerator
     ''' yields a check, so leaving it untouched after the last check ends the rows. Checks must be
-    ''' assigned first, because the enumerator is created only in that setter.
+    ''' assigned first, because the enumerator is first created in that setter.
     ''' </summary>
     Public Sub PRITANIXViewSummary_FetchData(ByVal Sender As Object, ByVal eArgs As FetchEventArgs) Handles Me.FetchData
+        _ChecksEnumeratorUsed = True
         If _ChecksEnumerator.MoveNext = True Then
             _Check = _ChecksEnumerator.Current
             eArgs.EOF = False
