@@ -313,44 +313,44 @@ Public Class rptPreorderQty
                     SwitchLabels(True)
                     Dim PopulatedFacilities As Integer = _Locations.Count - 1
                     If PopulatedFacilities > 0 Then
-                        ' The location text is placed verbatim inside single quotes in the filter
-                        ' and must equal a Sort1 value exactly.
-                        _InvoiceDetails.GetItemCount("ProductID = " & _Product.ProductID & " AND Sort1 = '" & _Locations(1) & "'", Qty, True)
+                        ' The location text, with single quotes doubled, is placed inside single
+                        ' quotes in the filter and must equal a Sort1 value exactly.
+                        _InvoiceDetails.GetItemCount("ProductID = " & _Product.ProductID & " AND Sort1 = '" & Convert.ToString(_Locations(1)).Replace("'", "''") & "'", Qty, True)
                         lblFac1Qty.Text = Qty
                         lblFac1Qty.Visible = True
                     End If
                     If PopulatedFacilities > 1 Then
-                        _InvoiceDetails.GetItemCount("ProductID = " & _Product.ProductID & " AND Sort1 = '" & _Locations(2) & "'", Qty, True)
+                        _InvoiceDetails.GetItemCount("ProductID = " & _Product.ProductID & " AND Sort1 = '" & Convert.ToString(_Locations(2)).Replace("'", "''") & "'", Qty, True)
                         lblFac2Qty.Text = Qty
                         lblFac2Qty.Visible = True
                     End If
                     If PopulatedFacilities > 2 Then
-                        _InvoiceDetails.GetItemCount("ProductID = " & _Product.ProductID & " AND Sort1 = '" & _Locations(3) & "'", Qty, True)
+                        _InvoiceDetails.GetItemCount("ProductID = " & _Product.ProductID & " AND Sort1 = '" & Convert.ToString(_Locations(3)).Replace("'", "''") & "'", Qty, True)
                         lblFac3Qty.Text = Qty
                         lblFac3Qty.Visible = True
                     End If
                     If PopulatedFacilities > 3 Then
-                        _InvoiceDetails.GetItemCount("ProductID = " & _Product.ProductID & " AND Sort1 = '" & _Locations(4) & "'", Qty, True)
+                        _InvoiceDetails.GetItemCount("ProductID = " & _Product.ProductID & " AND Sort1 = '" & Convert.ToString(_Locations(4)).Replace("'", "''") & "'", Qty, True)
                         lblFac4Qty.Text = Qty
                         lblFac4Qty.Visible = True
                     End If
                     If PopulatedFacilities > 4 Then
-                        _InvoiceDetails.GetItemCount("ProductID = " & _Product.ProductID & " AND Sort1 = '" & _Locations(5) & "'", Qty, True)
+                        _InvoiceDetails.GetItemCount("ProductID = " & _Product.ProductID & " AND Sort1 = '" & Convert.ToString(_Locations(5)).Replace("'", "''") & "'", Qty, True)
                         lblFac5Qty.Text = Qty
                         lblFac5Qty.Visible = True
                     End If
                     If PopulatedFacilities > 5 Then
-                        _InvoiceDetails.GetItemCount("ProductID = " & _Product.ProductID & " AND Sort1 = '" & _Locations(6) & "'", Qty, True)
+                        _InvoiceDetails.GetItemCount("ProductID = " & _Product.ProductID & " AND Sort1 = '" & Convert.ToString(_Locations(6)).Replace("'", "''") & "'", Qty, True)
                         lblFac6Qty.Text = Qty
                         lblFac6Qty.Visible = True
                     End If
                     If PopulatedFacilities > 6 Then
-                        _InvoiceDetails.GetItemCount("ProductID = " & _Product.ProductID & " AND Sort1 = '" & _Locations(7) & "'", Qty, True)
+                        _InvoiceDetails.GetItemCount("ProductID = " & _Product.ProductID & " AND Sort1 = '" & Convert.ToString(_Locations(7)).Replace("'", "''") & "'", Qty, True)
                         lblFac7Qty.Text = Qty
                         lblFac7Qty.Visible = True
                     End If
                     If PopulatedFacilities > 7 Then
-                        _InvoiceDetails.GetItemCount("ProductID = " & _Product.ProductID & " AND Sort1 = '" & _Locations(8) & "'", Qty, True)
+                        _InvoiceDetails.GetItemCount("ProductID = " & _Product.ProductID & " AND Sort1 = '" & Convert.ToString(_Locations(8)).Replace("'", "''") & "'", Qty, True)
                         lblFac8Qty.Text = Qty
                         lblFac8Qty.Visible = True
                     End If
@@ -378,7 +378,7 @@ Public Class rptPreorderQty
                 Detail.Height = 0.125!
                 ' The per-location count also feeds Total Items, so the footer totals only the
                 ' chosen location.
-                _InvoiceDetails.GetItemCount("ProductID = " & _Product.ProductID & " AND Sort1 = '" & _Loc1 & "'", Qty, True)
+                _InvoiceDetails.GetItemCount("ProductID = " & _Product.ProductID & " AND Sort1 = '" & _Loc1.Replace("'", "''") & "'", Qty, True)
                 lblProduct.Text = _Product.ShortDescription
                 lblQty.Text = Qty
                 _TotalQty += Qty
