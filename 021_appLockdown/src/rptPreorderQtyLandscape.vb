@@ -263,6 +263,7 @@ Public Class rptPreorderQtyLandscape
 					Dim ProductQty As Long
 					_InvoiceDetails.GetItemCount("ProductID = " & _Product.ProductID, ProductQty, True)
 					lblProduct.Text = _Product.ShortDescription
+					lblTotalQtyAllFac.Text = ProductQty
 					_TotalQty = _TotalQty + ProductQty
 				End If
 			Else
@@ -273,6 +274,7 @@ Public Class rptPreorderQtyLandscape
 				' are counted.
 				_InvoiceDetails.GetItemCount("ProductID = " & _Product.ProductID & " AND Sort1 = '" & Replace(_Loc1, "'", "''") & "'", ProductQty, True)
 				lblProduct.Text = _Product.ShortDescription
+				lblTotalQtyAllFac.Text = ProductQty
 				_TotalQty = _TotalQty + ProductQty
 			End If
 			' Shade flips only when a product row is formatted, so rows alternate grey and white
@@ -317,7 +319,7 @@ Public Class rptPreorderQtyLandscape
 		Else
 			lblProduct.Visible = True
 			lblProductAllFac.Visible = False
-			lblTotalQtyAllFac.Visible = False
+			lblTotalQtyAllFac.Visible = True
 		End If
 	End Sub
 
