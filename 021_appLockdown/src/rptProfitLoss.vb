@@ -144,6 +144,10 @@ Public Class rptProfitLoss
     Private Sub rptTransactions_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
         ' The page counter is reset so that a re-run numbers its pages from 1 again.
         _iPageNumber = 0
+        _TypeDBTotal = 0
+        _TypeCRTotal = 0
+        _DBTotal = 0
+        _CRTotal = 0
 
         FormatHeader(ReportHeader)
         FormatPageFooter(PageFooter)
@@ -178,6 +182,7 @@ Public Class rptProfitLoss
         ' account.
         If _bShowSubAccounts Then
             gfSubAccount.Visible = True
+            ghAccount.Visible = True
             gfAccount.Visible = True
         Else
             gfSubAccount.Visible = False
@@ -232,6 +237,8 @@ Public Class rptProfitLoss
                     If Not fe Is Nothing Then
                         lblDetailName.Text = fe.DisplayName
                         Detail.Visible = True
+                    Else
+                        Detail.Visible = False
                     End If
                 Else
                     Detail.Visible = False
