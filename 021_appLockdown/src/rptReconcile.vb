@@ -9,6 +9,7 @@ Public Class rptReconcile
 	Private _Reconcile As Reconcile
 	Private _TotalAmount As Long
 	Private _bFirstPass As Boolean
+	Private _iGroup As Long
 
     Private Const MAX_GROUP As Integer = 5
 
@@ -24,6 +25,7 @@ Public Class rptReconcile
 		End Get
 		Set
 			Me._Reconcile = Value
+			Me._iGroup = 0
 
 			Me._Transactions = Me._Reconcile.LoadTransactions()
 			Me._Transactions.ActivateFilter(Me._Reconcile.ItemGroupFilter(Reconcile.ReconcileItemGroupEnum.Deposits), "CheckNumber ASC, DatePosted ASC, ReissueNumber ASC", DataViewRowState.CurrentRows)
@@ -226,10 +228,10 @@ Public Class rptReconcile
 	''' <summary>
 	''' Feeds rows group by group. The first group's enumerator is built in the Reconcile setter.
 	''' When it runs out, iGroup moves to the next group that has rows, and empty groups are
-	''' skipped. iGroup is Static, so it keeps its value between FetchData calls.
+	''' skipped. iGroup is kept in _iGroup between FetchData calls, and the Reconcile setter resets it.
 	''' </summary>
 	Private Sub rptTransactions_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs) Handles Me.FetchData
-		Static iGroup As Long = 0
+		Dim iGroup As Long = Me._iGroup
 		Dim bFound As Boolean
 		If Me._TransactionEnumerator.MoveNext Then
 			eArgs.EOF = False
@@ -265,6 +267,7 @@ Public Class rptReconcile
 
         ' GroupHeader1 groups on this field, so a change in iGroup starts a new header and footer.
         ' It is also set on the EOF call.
+        Me._iGroup = iGroup
         Me.Fields("GroupID").Value = iGroup
     End Sub
 
