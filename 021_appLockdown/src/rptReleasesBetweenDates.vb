@@ -1047,7 +1047,7 @@ Public Class rptReleasesBetweenDates
                     ElseIf ParentTransaction.Type = libLockdown.Transaction.TransactionType.ttDebitBalanceTransactions Then
                       If ParentTransaction.BillType = libLockdown.Transaction.BillTypeEnum.cdDebitCard Then
                         lblDebitCards.Value += ChildTransaction.WriteAmount
-                      ElseIf Not ParentTransaction.BillType = libLockdown.Transaction.BillTypeEnum.Donation Then
+                      ElseIf ParentTransaction.BillType = libLockdown.Transaction.BillTypeEnum.Donation Then
                         lblDonation.Value += ChildTransaction.WriteAmount
                       End If
                     End If
