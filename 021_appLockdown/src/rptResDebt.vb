@@ -651,6 +651,8 @@ Public Class rptResDebt
     Private Sub rptTransactions_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.ReportStart
         ' Reset here so a rerun of the same report numbers its pages from 1 again.
         _iPageNumber = 0
+        _TotalBilled = 0
+        _TotalCollected = 0
         modReports.FormatHeader(Me.ReportHeader)
         modReports.FormatPageFooter(Me.PageFooter)
         modReports.FormatPageHeader(Me.PageHeader)
@@ -698,6 +700,9 @@ Public Class rptResDebt
                 If _Transaction.Type = libLockdown.Transaction.TransactionType.PropertyTax Then
                     lblBillAmount.Text = modGeneral.MoneyFormat(_Transaction.WriteAmount)
                     lblBillClrAmount.Text = modGeneral.MoneyFormat(_Transaction.ClrAmount)
+                Else
+                    lblBillAmount.Text = ""
+                    lblBillClrAmount.Text = ""
                 End If
                 txtComment.Text = _Transaction.DisplayComment
                 lblDate.Text = _Transaction.DateWritten.ToShortDateString()
