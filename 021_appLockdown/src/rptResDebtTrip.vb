@@ -769,6 +769,10 @@ Public Class rptResDebtTrip
 	Private Sub rptTransactions_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
 		' This resets the page count so that running the report again starts at page 1.
 		_iPageNumber = 0
+		_TotalTripCollected = 0
+		_TotalOrigBilled = 0
+		_TotalTripped = 0
+		_TotalPreTrip = 0
 		FormatHeader(Me.ReportHeader)
 		FormatPageFooter(Me.PageFooter)
 		FormatPageHeader(Me.PageHeader)
@@ -874,7 +878,7 @@ Public Class rptResDebtTrip
 				If _TripTransactions.Count > 0 Then
 					_BridgeTrans = _BridgeTransactions(0)
 					_TripTrans = _TripTransactions(0)
-					_TransDetail = _TransDetails(0)
+					If _TransDetails.Count > 0 Then _TransDetail = _TransDetails(0)
 				End If
 			End If
 		Else
