@@ -44,9 +44,8 @@ Public Class rptResFundDebt
         End Get
         Set(ByVal Value As libLockdown.TransactionList)
             _Transactions = Value
-            ' FetchData reads this enumerator, and it is only created here, so Transactions
-            ' must be assigned before the report runs. The enumerator is never reset, so a
-            ' second run continues from where the first one ended.
+            ' FetchData reads this enumerator. It is created again when each run starts, so
+            ' every run begins at the first transaction.
             _TransactionEnumerator = _Transactions.GetEnumerator()
         End Set
     End Property
@@ -547,6 +546,9 @@ Public Class rptResFundDebt
     Private Sub rptResHousingDebt_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         ' The counter is reset so page numbers start at 1 on every run of this instance.
         _iPageNumber = 0
+        _TotalBilled = 0
+        _TotalCollected = 0
+        _TransactionEnumerator = _Transactions.GetEnumerator()
         modReports.FormatHeader(Me.ReportHeader)
         modReports.FormatPageFooter(Me.PageFooter)
         modReports.FormatPageHeader(Me.PageHeader)
@@ -592,6 +594,9 @@ Public Class rptResFundDebt
                 If _Transaction.Type = libLockdown.Transaction.TransactionType.Bill Then
                     Me.lblBillAmount.Text = modGeneral.MoneyFormat(_Transaction.WriteAmount)
                     Me.lblBillClrAmount.Text = modGeneral.MoneyFormat(_Transaction.ClrAmount)
+                Else
+                    Me.lblBillAmount.Text = ""
+                    Me.lblBillClrAmount.Text = ""
                 End If
                 Me.txtComment.Text = _Transaction.DisplayComment
                 Me.lblDate.Text = _Transaction.DateWritten.ToShortDateString
