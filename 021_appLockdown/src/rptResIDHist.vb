@@ -138,9 +138,9 @@ Public Class rptResIDHist
             txtResName.Text = _Resident.DisplayName
             txtResLocation.Text = _Resident.DisplayLocation
             If libLockdown.Globals.GlobalSettings.UserOptions.CalbemexInterfaceEnabled OrElse libLockdown.Globals.GlobalSettings.UserOptions.CalbemexDebitInterfaceEnabled Then
-                ' Appends to the designer text "Telephone PIN # ", and only when a phone interface
+                ' Sets the designer text "Telephone PIN # " followed by the PIN, and only when a phone interface
                 ' option is on.
-                lblTelPin.Text &= _Resident.PhonePassword
+                lblTelPin.Text = "Telephone PIN # " & _Resident.PhonePassword
                 lblTelPin.Visible = True
             End If
 
