@@ -108,6 +108,8 @@ Public Class rptResPaymentSched
         ' appears from page two on.
         If _iPageNumber > 0 Then
             lblTitlePerPage.Visible = True
+        Else
+            lblTitlePerPage.Visible = False
         End If
 
     End Sub
