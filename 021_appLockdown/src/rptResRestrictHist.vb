@@ -193,11 +193,12 @@ Public Class rptResRestrictHist
     Private Sub GroupHeader2_Format(sender As Object, e As EventArgs) Handles GroupHeader2.Format
         If Not _RestrictionAssignment Is Nothing Then
             If Not Me.Residents Is Nothing Then
-                Me.Resident = _Residents.Find(_RestrictionAssignment.EntityID)
-                If Not Me.Resident Is Nothing Then
-                    _Hide = False
-                    Me.GroupHeader2.Visible = True
-                    Me.lblResident.Text = Me.Resident.DisplayName
+                Dim aResident As FinancialEntity
+                aResident = _Residents.Find(_RestrictionAssignment.EntityID)
+                If Not aResident Is Nothing Then
+                    _Hide = _Restrictions.Find(_RestrictionAssignment.RestrictionID) Is Nothing
+                    Me.GroupHeader2.Visible = Not _Hide
+                    Me.lblResident.Text = aResident.DisplayName
                 Else
                     _Hide = True
                     Me.GroupHeader2.Visible = False
