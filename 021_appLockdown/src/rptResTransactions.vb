@@ -10,8 +10,8 @@ Public Class rptResTransactions
     Inherits GrapeCity.ActiveReports.SectionReport
 
     ''' <summary>
-    ''' Assign through the Transactions property rather than this field. Only the property setter
-    ''' creates the enumerator that FetchData walks.
+    ''' Assign through the Transactions property rather than this field. The property setter and
+    ''' ReportStart create the enumerator that FetchData walks.
     ''' </summary>
     Public _Transactions As New TransactionList
     Private _Transaction As Transaction
@@ -51,8 +51,8 @@ Public Class rptResTransactions
         End Get
         Set(value As TransactionList)
             _Transactions = value
-            ' FetchData calls MoveNext on this enumerator with no null check, so this setter must
-            ' run before the report starts.
+            ' FetchData calls MoveNext on this enumerator with no null check. ReportStart creates
+            ' it again for each run.
             _TransactionEnumerator = _Transactions.GetEnumerator()
         End Set
     End Property
@@ -694,6 +694,8 @@ Public Class rptResTransactions
     Private Sub rptTransactions_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         ' Reset at start so running the report again numbers pages from 1.
         _iPageNumber = 0
+        _TotalAmount = 0
+        _TransactionEnumerator = _Transactions.GetEnumerator()
         FormatHeader(ReportHeader)
         FormatPageFooter(PageFooter)
         FormatPageHeader(PageHeader)
