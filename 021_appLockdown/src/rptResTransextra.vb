@@ -1044,11 +1044,11 @@ Public Class rptResTransextra
                     ' date and a different ID, or the same date and a higher ID. Within one day,
                     ' ID order stands in for posting order.
                     If entry.AccountID = acct.AccountID And (entry.DatePosted > Transaction.DatePosted And Not (entry.TransactionID = Transaction.TransactionID) Or entry.DatePosted = Transaction.DatePosted And entry.TransactionID > Transaction.TransactionID) Then
-                        ' For 2000, a later credit raised the balance and a later debit lowered
+                        ' For 2000 and 2100, a later credit raised the balance and a later debit lowered
                         ' it, so lngSpendChange holds the net rise since the transaction. Example:
                         ' balance 5000, one later credit of 1000 and debit of 0 gives a change of
                         ' 1000 and a spending balance of 4000.
-                        If acct.AccountNumber = 2000 Then
+                        If acct.AccountNumber = 2000 Or acct.AccountNumber = 2100 Then
                             lngSpendChange -= entry.DBAmount
                             lngSpendChange += entry.CRAmount
                         Else
