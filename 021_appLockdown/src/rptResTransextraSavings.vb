@@ -958,9 +958,13 @@ Public Class rptResTransextraSavings
                     ' falls back to BookingID plus ".jpg".
                     If GlobalSettings.StationConfig.AllowSharedFolders Then
                         If Resident.PhotoFile.Length > 0 Then
-                            picResident.Image = New Bitmap(Path.Combine(GlobalSettings.UserOptions.PhotoFolder, Resident.PhotoFile))
+                            Using bmp As New Bitmap(Path.Combine(GlobalSettings.UserOptions.PhotoFolder, Resident.PhotoFile))
+                                picResident.Image = New Bitmap(bmp)
+                            End Using
                         Else
-                            picResident.Image = New Bitmap(Path.Combine(GlobalSettings.UserOptions.PhotoFolder, Resident.BookingID & ".jpg"))
+                            Using bmp As New Bitmap(Path.Combine(GlobalSettings.UserOptions.PhotoFolder, Resident.BookingID & ".jpg"))
+                                picResident.Image = New Bitmap(bmp)
+                            End Using
                         End If
                     Else
                         If Resident.PhotoFile.Length > 0 Then
