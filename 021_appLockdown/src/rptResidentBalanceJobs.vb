@@ -83,7 +83,7 @@ Public Class rptResidentBalanceJobs
             Else
                 lblLocationHeader.Visible = False
                 lblLocation.Visible = False
-                lblName.Size = New System.Drawing.SizeF(CType(4.167, Single), CType(0.2, Single))
+                lblName.Size = New System.Drawing.SizeF(CType(3.8125, Single), CType(0.2, Single))
             End If
         End Set
     End Property
