@@ -1105,9 +1105,10 @@ Public Class rptResidentBalanceLevels
                         End If
 
                         ' In indigent mode the printed amount and the grand total use the indigent
-                        ' balance, not the full account total.
+                        ' balance, not the full account total. A row hidden below for its zero
+                        ' total adds nothing to the grand total.
                         lblAmount.Text = MoneyFormat(iTempIndigentBalance)
-                        _TotalAmount += iTempIndigentBalance
+                        If _ShowZeroAmounts Or Not bHideAmount Then _TotalAmount += iTempIndigentBalance
 
                     Else
                         If lngTempTotalAmount = 0 Then
@@ -1119,8 +1120,8 @@ Public Class rptResidentBalanceLevels
 
                     End If
                 End If
-                ' Zero-balance rows are dropped here unless ShowZeroAmounts is on. This runs after
-                ' the amount was added to the total, which is harmless because the amount is zero.
+                ' Zero-balance rows are dropped here unless ShowZeroAmounts is on. Their amounts are
+                ' left out of the total above (outside indigent mode the amount is zero anyway).
                 If _ShowZeroAmounts = False And bHideAmount Then
                     Me.Detail.Visible = False
                 End If
