@@ -348,6 +348,7 @@ Public Class rptResidentBalanceRoster
             lblLocation.Text = _Resident.Location1 & _Resident.Location2 & _Resident.Location3
 
             If _ResidentHash Is Nothing Then
+                Detail.Visible = True
                 lblClosed.Visible = Not _Resident.IsActive
             End If
             If _bUseLedgerReference Then
