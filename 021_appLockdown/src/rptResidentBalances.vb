@@ -450,6 +450,14 @@ Partial Public Class rptResidentBalances
     Handles Me.ReportStart
         ' Resetting here makes a rerun number its pages from 1.
         _iPageNumber = 0
+        _TotalAmount = 0
+        _TotalAmountSecondary = 0
+        _TotalAmountSecSavings = 0
+        _TotalResidents = 0
+        _Shade = False
+        If _Residents IsNot Nothing Then
+            _ResidentEnumerator = _Residents.GetEnumerator
+        End If
         If Me._bUseSinceDate Then
             _AccountChanges.SinceDate = _SinceDate
             ' Changes are loaded once per run. SinceDate and UseSinceDate must be set before the
@@ -482,6 +490,9 @@ Partial Public Class rptResidentBalances
                 Me.txtSubTitle.Visible = True
                 Me.lblTitlePerPage.Visible = True
                 Me.txtSubTitle.Location = New PointF(0.5, 0.375)
+            Else
+                Me.txtSubTitle.Visible = False
+                Me.lblTitlePerPage.Visible = True
             End If
         End If
     End Sub
@@ -743,17 +754,17 @@ Partial Public Class rptResidentBalances
                             _TotalAmountSecondary += iHoldsAcctBalance
                         Else
                             If _DebtRpt Then
-                                lblAmount.Text = MoneyFormat(iRoomDebtBalance)
-                                lblSecondaryAmount.Text = MoneyFormat(lCurrentBalance)
-                                _TotalAmount += iRoomDebtBalance
-                                _TotalAmountSecondary += lCurrentBalance
+                                lblAmount.Text = MoneyFormat(lCurrentBalance)
+                                lblSecondaryAmount.Text = MoneyFormat(iRoomDebtBalance)
+                                _TotalAmount += lCurrentBalance
+                                _TotalAmountSecondary += iRoomDebtBalance
                                 If lCurrentBalance = 0 Then bIsZeroBalance = True
                             Else
 
                                 If _bIndigentsOnly Then
                                     If lCurrentBalance = 0 Then bIsZeroBalance = True
                                     lblAmount.Text = MoneyFormat(iIndigentAcctBalance)
-                                    _TotalAmount += iIndigentAcctBalance
+                                    If _ShowZeroAmounts Or Not bIsZeroBalance Then _TotalAmount += iIndigentAcctBalance
                                 Else
                                     If lCurrentBalance = 0 Then bIsZeroBalance = True
                                     lblAmount.Text = MoneyFormat(lCurrentBalance)
@@ -787,9 +798,8 @@ Partial Public Class rptResidentBalances
 
     Private Sub rptTransactions_FetchData(ByVal sender As Object, ByVal eArgs As FetchEventArgs) _
  Handles Me.FetchData
-        ' The enumerator is created only by the Residents property setter. Residents must be
-        ' assigned before the report runs. Filling the public _Residents field directly does not
-        ' restart it.
+        ' The enumerator is created by the Residents property setter and again at report start
+        ' from the current _Residents list.
         If _ResidentEnumerator.MoveNext = True Then
             eArgs.EOF = False
             _Resident = _ResidentEnumerator.Current
