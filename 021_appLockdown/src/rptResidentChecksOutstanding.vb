@@ -873,6 +873,7 @@ Public Class rptResidentChecksOutstanding
     Private Sub rptTransactions_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
         ' The page counter is reset so that a rerun numbers its pages from 1 again.
         _iPageNumber = 0
+        _TotalAmount = 0
 
         FormatHeader(Me.ReportHeader)
         FormatPageFooter(Me.PageFooter)
@@ -917,7 +918,7 @@ Public Class rptResidentChecksOutstanding
 
         ' Years of 1900 or earlier are treated as no date and printed blank.
         If fe.Birthday.Year > 1900 Then
-            lblBirthday.Text = fe.Birthday.ToString
+            lblBirthday.Text = fe.Birthday.ToString("M/d/yyyy")
         Else
             lblBirthday.Text = ""
         End If
