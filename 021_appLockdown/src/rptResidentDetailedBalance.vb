@@ -792,6 +792,7 @@ Public Class rptResidentDetailedBalance
   ''' sums.
   ''' </summary>
   Private Sub rptResidents_ReportStart(sender As Object, e As EventArgs) Handles MyBase.ReportStart
+    _iPageNumber = 0
     _ResidentCount = 0
     _TotalBalance = 0
     _TotalHeld = 0
