@@ -117,8 +117,12 @@ Public Class rptResidentHolds
     End Sub
 
     Private Sub rptTransactions_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
-        ' Resetting here restarts page numbering if the report is run again.
+        ' Resetting here restarts page numbering, totals and shading if the report is run again.
         _iPageNumber = 0
+        _TotalHoldAmount = 0
+        _TotalHolds = 0
+        _Shaded = False
+        _OldResident = Nothing
         'Header Setup.
         modReports.FormatHeader(ReportHeader)
         'Footer Setup.
@@ -143,6 +147,9 @@ Public Class rptResidentHolds
             txtSubTitle.Visible = True
             lblTitlePerPage.Visible = True
             txtSubTitle.Location = New PointF(0.5, 0.375)
+        Else
+            txtSubTitle.Visible = False
+            lblTitlePerPage.Visible = True
         End If
     End Sub
 
