@@ -783,8 +783,8 @@ Public Class rptResidentInvoiceTaxTotal
             lblDate.Text = _Invoice.DatePosted.ToShortDateString
             lblIDName.Text = _CustomerResident.DisplayName
             lblLocation.Text = _CustomerResident.Location1
-            ' The first column is filled with the resident's CustomerEntityID.
-            lblInvoiceID.Text = _CustomerResident.CustomerEntityID
+            ' The first column is filled with the invoice's TransactionID.
+            lblInvoiceID.Text = _Invoice.TransactionID
             lblTax.Visible = _ShowTax
         Else
             Detail.Visible = False
