@@ -72,6 +72,7 @@ Public Class rptResidentLocations
     Private Sub rptTransactions_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
         ' Restart numbering so a re-run begins at page 1.
         _iPageNumber = 0
+        _TotalResidents = 0
 
         ' Format the header, footer, and page header so that all reports look alike.
         FormatHeader(Me.ReportHeader)
