@@ -595,6 +595,9 @@ Public Class rptResidentMergeHistory
     Private Sub rptTransactions_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.ReportStart
         ' This reset makes a second run number its pages from 1 again.
         _iPageNumber = 0
+        _MergedIntoAccountPrinted = False
+        _MergedIntoAccountPrinting = False
+        _ResidentEnumerator = CType(_Residents.GetEnumerator, FinancialEntityList.EntityEnumerator)
         modReports.FormatHeader(ReportHeader)
         modReports.FormatPageFooter(PageFooter)
         modReports.FormatPageHeader(PageHeader)
@@ -667,8 +670,8 @@ Public Class rptResidentMergeHistory
 
     ''' <summary>
     ''' Before the listed residents, this yields the merged-into account once as the first row. The
-    ''' flag that stops it repeating is set only in Detail_Format. MergeResidents must be set before
-    ''' the report runs, because the enumerator is created only in that setter.
+    ''' flag that stops it repeating is set only in Detail_Format. The enumerator over MergeResidents
+    ''' is created again each time the report starts.
     ''' </summary>
     Private Sub rptTransactions_FetchData(sender As Object, eArgs As FetchEventArgs) Handles MyBase.FetchData
         If Not _MergedIntoAccountPrinted AndAlso _ResidentMergedInto IsNot Nothing Then
