@@ -11,8 +11,8 @@ Public Class rptResidentPropertyGroups
     Private _PropertyGroups As New PropertyGroupList
     Private _ResidentPropertyList As New ResidentPropertyList
     ''' <summary>
-    ''' This is created only in the PropertyGroupList setter, so that list must be assigned before
-    ''' the report runs.
+    ''' This is created in the PropertyGroupList setter and again at report start, so each run
+    ''' reads the whole list.
     ''' </summary>
     Private _PropertyGroupEnumerator As PropertyGroupList.PropertyGroupEnumerator
 
@@ -637,6 +637,8 @@ Public Class rptResidentPropertyGroups
     Private Sub rptResidentPropertyGroups_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
         _QtyTotal = 0
         _ValueTotal = 0
+        _iPageNumber = 0
+        _PropertyGroupEnumerator = _PropertyGroups.GetEnumerator
 
         ' This hides the value column in the header, the rows and the footer together. Values are
         ' still summed into the total.
