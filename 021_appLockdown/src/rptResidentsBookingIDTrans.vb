@@ -65,6 +65,8 @@ Public Class rptResidentsBookingIDTrans
 
     Private Sub rptResidentsBookingIDTrans_ReportStart(sender As Object, e As System.EventArgs) Handles Me.ReportStart
         _iPageNumber = 0
+        _TotalTrans = 0
+        _TotalResidents = 0
 
         FormatHeader(ReportHeader)
 
