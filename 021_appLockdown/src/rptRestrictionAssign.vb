@@ -84,6 +84,7 @@ Public Class rptRestrictionAssign
 
     Private Sub rptTransactions_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
         _iPageNumber = 0
+        _TotalResidents = 0
         FormatHeader(ReportHeader)
         FormatPageFooter(PageFooter)
         FormatPageHeader(PageHeader)
