@@ -52,7 +52,7 @@ Public Class rptScheduledPaymentsSummary
         lblPrintDate.Text = "Printed " & Date.Today.ToShortDateString()
     End Sub
     Private Sub rptTransactions_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
-
+        _iIndex = -1
         _iPageNumber = 0
     End Sub
     Private Sub PageHeader_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageHeader.Format
