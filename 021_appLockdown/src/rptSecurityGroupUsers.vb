@@ -80,6 +80,10 @@ Public Class rptSecurityGroupUsers
         ' Both counters are reset here so that running the same report again starts from zero.
         _NumUsers = 0
         _iPageNumber = 0
+        ' The user list is also restarted from the first user, once Users has been assigned.
+        If _UserEnumerator IsNot Nothing Then
+            _UserEnumerator = _Users.GetEnumerator
+        End If
 
         FormatHeader(ReportHeader)
         FormatPageFooter(PageFooter)
@@ -590,8 +594,8 @@ Public Class rptSecurityGroupUsers
         End Get
         Set(ByVal Value As UserList)
             _Users = Value
-            ' The enumerator is taken once per assignment, so assigning Users again restarts the
-            ' list from the first user.
+            ' The enumerator is taken on each assignment and again at each report start, so
+            ' assigning Users again restarts the list from the first user.
             _UserEnumerator = _Users.GetEnumerator
         End Set
     End Property
@@ -616,7 +620,7 @@ Public Class rptSecurityGroupUsers
 
 
     Private Sub rptTransactions_FetchData(ByVal sender As Object, ByVal eArgs As GrapeCity.ActiveReports.SectionReport.FetchEventArgs) Handles MyBase.FetchData
-        ' Users must be assigned before the report runs, because only its setter creates
+        ' Users must be assigned before the report runs, because its setter first creates
         ' _UserEnumerator; otherwise this MoveNext call is made on Nothing and throws.
         If _UserEnumerator.MoveNext Then
             eArgs.EOF = False
