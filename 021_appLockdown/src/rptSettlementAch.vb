@@ -5,6 +5,7 @@ Public Class rptSettlementAch
 
     Public Property Text As String
         Set(value As String)
+            _Text = value
             _SplitText = value.Split(New Char() {Chr(13)})
         End Set
         Get
