@@ -107,6 +107,10 @@ Public Class rptSimpleWorkReleasePay
         ' The page counter restarts on every run, so the page numbers and first-page check begin
         ' from the first page.
         _iPageNumber = 0
+        _TotalRecords = 0 : _TotalGross = 0 : _TotalNet = 0 : _TotalFees = 0 : _TotalToResident = 0
+        _Shade = True
+        _WRPaymentEnumerator = _WRPayments.GetEnumerator
+        lblTotalRecords.Text = "Total Records: "
 
         modReports.FormatHeader(ReportHeader)
         modReports.FormatPageFooter(PageFooter)
