@@ -142,6 +142,7 @@ Public Class rptTRIPDebtAttach
 		' send which entity to print
 		_FooterResident = _Resident
 		If _Resident IsNot Nothing Then
+			Detail.Visible = True
 			If Detail.Visible Then
 				Try
 					Dim report As New srptResDebtAttachment()
