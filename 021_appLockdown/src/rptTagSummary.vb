@@ -90,6 +90,7 @@ Public Class rptTagSummary
 
     Private Sub rptTransactions_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.ReportStart
         _iPageNumber = 0
+        _iIndex = -1
         _TotalCleared = 0
         _TotalAll = 0
     End Sub
