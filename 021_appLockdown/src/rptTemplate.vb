@@ -527,6 +527,7 @@ Public Class rptTemplate
     ''' </summary>
     Private Sub rptTransactions_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
         _iPageNumber = 0
+        _iIndex = -1
     End Sub
 
     Private Sub PageHeader_Format(sender As Object, e As EventArgs) Handles PageHeader.Format
