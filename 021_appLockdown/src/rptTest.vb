@@ -241,9 +241,9 @@ Public Class rptTest
         ' Runs each time Detail is formatted. Loading replaces the RTF set in InitializeComponent,
         ' so ReplaceField must come after it.
         RichTextBox1.LoadFile("c:\testletter.rtf")
-        ' Today holds midnight, so ToString also writes a midnight time, in the current culture's
-        ' format.
-        RichTextBox1.ReplaceField("Date", Today.ToString)
+        ' Today holds midnight, so only the date is written, in the current culture's
+        ' short date format.
+        RichTextBox1.ReplaceField("Date", Today.ToShortDateString)
         Dim ss As New GrapeCity.ActiveReports.Export.Word.Section.RtfExport
     End Sub
 End Class
