@@ -660,6 +660,7 @@ Public Class rptTransReceipt
             _LastTransType = _Transaction.Type
             lblType.Text = _Transaction.DisplayType(_Resident)
             lblBillAmount.Visible = False
+            txtComment.Width = lblAmount.Left - txtComment.Left
 
             ' These types print no plain amount; only combo type 12 shows one, as the amount
             ' column on a window receipt or as an "ADBL" bill amount otherwise.
@@ -763,11 +764,10 @@ Public Class rptTransReceipt
             If _Transaction.ParentTransactionID = 0 Then
                 _MainTransaction = _Transaction
             End If
-            ' A window receipt stops at the first child transaction, so that row and everything
-            ' after it are left out.
+            ' A window receipt skips child transactions, so only the parentless rows print.
             If _WindowReceipt Then
                 If _Transaction.ParentTransactionID > 0 Then
-                    eArgs.EOF = True
+                    rptTransactions_FetchData(sender, eArgs)
                 Else
                 End If
             End If
@@ -944,7 +944,7 @@ Public Class rptTransReceipt
                     Dim FileInfos() As System.IO.FileInfo = DirInfo.GetFiles(String.Concat(detail.SignatureGuid, ".dat"))
                     If FileInfos.Length > 0 Then
                         Dim Serialized As String
-                        Using input As New System.IO.FileStream(FileInfos(0).FullName, System.IO.FileMode.Open)
+                        Using input As New System.IO.FileStream(FileInfos(0).FullName, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite)
                             Dim file As New IO.StreamReader(input)
                             Serialized = file.ReadToEnd
                             file.Close()
