@@ -732,7 +732,7 @@ Public Class rptTransReceipt55MM
             ' If the window receipt, we want to suppress the transaction if it's not the main transaction
             If _WindowReceipt Then
                 If _Transaction.ParentTransactionID > 0 Then
-                    eArgs.EOF = True
+                    rptTransactions_FetchData(sender, eArgs)
                 End If
             End If
 
@@ -918,7 +918,7 @@ Public Class rptTransReceipt55MM
                         fi = fa(0)
                         ' Next we need to get the image stream back from disk
                         Dim sSignature As String
-                        Using oStream As New IO.FileStream(fi.FullName, IO.FileMode.Open)
+                        Using oStream As New IO.FileStream(fi.FullName, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
                             Dim oReader As New IO.StreamReader(oStream)
                             sSignature = oReader.ReadToEnd
                             oReader.Close()
