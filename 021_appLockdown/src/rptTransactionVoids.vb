@@ -92,7 +92,7 @@ Public Class rptTransactionVoids
             txtComment.Text = _Transaction.CommentOrig
             lblAmount.Text = MoneyFormat(_Transaction.WriteAmount)
             lblDate.Text = _Transaction.DateWritten.ToString("MM/dd/yyyy")
-            lblUser.Text = _Users.Find(_Transaction.UserID).DisplayName
+            lblUser.Text = If(_Users.Find(_Transaction.UserID)?.DisplayName, "")
             Dim someResident As FinancialEntity = _Residents.Find(_Transaction.PrimaryEntityID)
             ' If no resident matches, the cell is left blank.
             If Not someResident Is Nothing Then
