@@ -648,6 +648,8 @@ Public Class rptTransactions
     ''' </summary>
     Private Sub rptTransactions_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         _iPageNumber = 0
+        _TotalAmount = 0
+        _ResidentGroupProcessed = False
         FormatHeader(Me.ReportHeader)
         FormatPageFooter(Me.PageFooter)
         FormatPageHeader(Me.PageHeader)
