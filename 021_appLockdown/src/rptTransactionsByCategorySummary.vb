@@ -70,7 +70,8 @@ Public Class rptTransactionsByCategorySummary
             _Data = Value
             ' Distinct and sorted, so each name prints once per category in alphabetical order.
             ' The same name can still appear under both categories. Setting Data resets the
-            ' enumerator, so Data must be set before the report runs. A Nothing value throws here.
+            ' enumerator, as ReportStart does again, so Data must be set before the report runs. A
+            ' Nothing value throws here.
             TransactionNames = (From F As TransactionsByCategoryReportData In _Data Where F.ToInmate = TransactionsByCategoryType.ToInmate Select F.TransactionName).Distinct().OrderBy(Function(f) f).ToList()
             TransactionNamesEnumerator = TransactionNames.GetEnumerator
         End Set
@@ -806,8 +807,15 @@ Public Class rptTransactionsByCategorySummary
         lblPrintDate.Text = "Printed " & DateTime.Today.ToShortDateString
     End Sub
     Private Sub rptTransactions_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
-        ' Reset here so that running the report again numbers its pages from 1.
+        ' Reset here so that running the report again numbers its pages from 1 and starts with the
+        ' ToInmate group.
         _iPageNumber = 0
+        Category = TransactionsByCategoryType.ToInmate
+        _GroupFooterRan = False
+        If _Data IsNot Nothing Then
+            TransactionNames = (From F As TransactionsByCategoryReportData In _Data Where F.ToInmate = TransactionsByCategoryType.ToInmate Select F.TransactionName).Distinct().OrderBy(Function(f) f).ToList()
+            TransactionNamesEnumerator = TransactionNames.GetEnumerator
+        End If
 
         modReports.FormatHeader(ReportHeader)
         modReports.FormatPageFooter(PageFooter)
@@ -863,8 +871,9 @@ Public Class rptTransactionsByCategorySummary
     Private _GroupFooterRan As Boolean = False
 
     Private Sub GroupFooter_Format(sender As Object, e As EventArgs) Handles GroupFooter.Format
-        If _GroupFooterRan = True Then
-            ' Later footers use the current Category, which is FromInmate by then.
+        If _GroupFooterRan = True OrElse Not _Data.Any(Function(F) F.ToInmate = TransactionsByCategoryType.ToInmate) Then
+            ' Later footers, or the only footer when there is no ToInmate group, use the current
+            ' Category, which is FromInmate by then.
             lblGroupSubtotal.Text = MoneyFormat((From F As TransactionsByCategoryReportData In _Data Where F.ToInmate = Category Select F.Amount).Sum)
             lblGroupCredits.Text = MoneyFormat((From F As TransactionsByCategoryReportData In _Data Where F.Amount > 0 AndAlso F.ToInmate = Category Select F.Amount).Sum)
             lblGroupDebits.Text = MoneyFormat((From F As TransactionsByCategoryReportData In _Data Where F.Amount < 0 AndAlso F.ToInmate = Category Select F.Amount).Sum)
