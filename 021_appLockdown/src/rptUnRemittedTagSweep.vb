@@ -176,7 +176,7 @@ Public Class rptUnRemittedTagSweep
         If _iPageNumber > 0 Then
             lblTitlePerPage.Text = _sTitle
         Else
-            lblTitlePerPage.Text = "Transactions Covered by Check"
+            lblTitlePerPage.Text = _sTitle
         End If
     End Sub
 
