@@ -792,7 +792,11 @@ Public Class rptUnpaidPayroll
 
                 txtID.Text = oResident.ResidentIDString
                 txtName.Text = oResident.Name
-                txtJob.Text = oJob.Name
+                If oJob Is Nothing Then
+                    txtJob.Text = ""
+                Else
+                    txtJob.Text = oJob.Name
+                End If
                 txtPayGrade.Text = oPayGrade.Name
                 ' The shown dates are the assignment's dates clipped to the pay period by
                 ' JobAssignment.
