@@ -45,7 +45,7 @@ Partial Public Class rptUnpaidPayrollWithSavings
             sResIDs = sResIDs & ")"
             _Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityIDList, sResIDs)
             ' Rows come out in this resident order, then by DateAssigned within each resident.
-            _Residents.ActivateFilter("", "LastName ASC, FirstName DESC, SSNString ASC", DataViewRowState.CurrentRows)
+            _Residents.ActivateFilter("", "LastName ASC, FirstName ASC, SSNString ASC", DataViewRowState.CurrentRows)
             'Have to load the initial pay periods here instead of on detail_format because
             'someone likes to do "For each  As Financialentity In _Residents"
             'and when Detail_format fires that radio button conracts to something
