@@ -76,6 +76,9 @@ Public Class rptVendingLocations
     Private Sub rptTransactions_ReportStart(sender As Object, e As EventArgs) Handles Me.ReportStart
         ' The page count is reset so that running the report again starts numbering at page one.
         _iPageNumber = 0
+        _LocationEnumerator = _VendLocations.GetEnumerator
+        _Shade = False
+        Me.lblTitlePerPage.Visible = False
 
         FormatHeader(Me.ReportHeader)
         FormatPageFooter(Me.PageFooter)
