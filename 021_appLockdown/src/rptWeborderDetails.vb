@@ -85,6 +85,10 @@ Public Class rptWeborderDetails
     Private _sTitle As String = ""
     Private _sSubTitle As String = ""
 
+    Private _PageHeaderShifted As Boolean = False
+    Private _InvoiceShifted As Boolean = False
+    Private _ResidentBatchShifted As Boolean = False
+
     Public Sub New()
         Me.ReportHeader = Nothing
         Me.PageHeader = Nothing
@@ -211,15 +215,16 @@ Public Class rptWeborderDetails
             lblNameHDR.Visible = False
         End If
 
-        If _ReportType <> 0 Then
+        If _ReportType <> 0 AndAlso Not _PageHeaderShifted Then
             Dim oPoint As PointF = Nothing
+            _PageHeaderShifted = True
 
             oPoint = lblOrdersHDR.Location
             ' Hiding the TF Shipping and Commission columns closes the gap by shifting the columns
             ' to their left rightward. Both header widths are 0.8125, so Orders moves by 1.625
             ' (3.75 to 5.375) and Subtotal moves from 4.25 to 5.875. Tax moves by 0.8125 (5.875 to
             ' 6.6875) and Shipping moves from 6.5 to 7.3125, so Shipping ends at Total's left edge
-            ' of 8.0. The shift adds to the current Location each time this handler runs.
+            ' of 8.0. The shift is applied to the Location only the first time this handler runs.
             oPoint.X = oPoint.X + (_TFShippingOffSet + (lblCommissionHDR.Width))
             lblOrdersHDR.Location = oPoint
 
@@ -393,8 +398,9 @@ Public Class rptWeborderDetails
             lblBatchCommission.Text = MoneyFormat(_BatchCommission)
 
 
-            If _ReportType <> 0 Then
+            If _ReportType <> 0 AndAlso Not _InvoiceShifted Then
                 Dim oPoint As PointF = Nothing
+                _InvoiceShifted = True
                 oPoint = lblBatchOrders.Location
                 ' Commission gets only the TF Shipping offset because only the TF Shipping column
                 ' lies to its right.
@@ -452,8 +458,9 @@ Public Class rptWeborderDetails
         Else
             Me.ResidentBatchGroup.Visible = False
         End If
-        If _ReportType <> 0 Then
+        If _ReportType <> 0 AndAlso Not _ResidentBatchShifted Then
             Dim oPoint As PointF = Nothing
+            _ResidentBatchShifted = True
 
             oPoint = lblResidentBatchOrders.Location
             oPoint.X = oPoint.X + (_TFShippingOffSet + (lblCommissionHDR.Width))
