@@ -151,7 +151,7 @@ Public Class rptWisconsinBondingCR203
                 ' skipped, and only the first address found is kept.
                 If _Trans.OrigTransactionID <> 0 AndAlso _Trans.ParentTransactionID <> 0 Then
                     _BondPaymentDetails.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, _Trans.ParentTransactionID)
-                    If Not _BondPaymentDetails Is Nothing Then
+                    If Not _BondPaymentDetails Is Nothing AndAlso _BondPaymentDetails.Count > 0 Then
                         If Not depositorNames.Contains(_BondPaymentDetails(0).DepositorName) AndAlso
                             _BondPaymentDetails(0).DepositorName <> "" Then
                             If depositorNames.Count > 0 Then
