@@ -84,12 +84,13 @@ Public Class rptWorkSignouts
         End Get
         Set(ByVal value As WorkSignoutsList)
             _Signouts = value
-            ' The enumerator is taken here. Setting Signouts again restarts it, but the totals are
-            ' not cleared.
+            ' The enumerator is taken here and again at report start, where the totals are cleared.
             _SignoutEnumerator = _Signouts.GetEnumerator
         End Set
     End Property
     Dim _TotalResidents As Integer = 0
+    Dim _FetchedResidents As New List(Of Long)
+    Dim _RunResidents As New List(Of Long)
     Dim _TotalHours As Decimal = 0
     Dim _TotalHoursVisible As Boolean = False
     Dim _iPageNumber As Long = 0
@@ -804,6 +805,11 @@ Public Class rptWorkSignouts
     Private Sub rptTransactions_ReportStart(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         ' A new run restarts page numbering at 1.
         _iPageNumber = 0
+        _TotalHours = 0
+        _TotalResidents = 0
+        _RunResidents.Clear()
+        _Resident = Nothing
+        If _Signouts IsNot Nothing Then _SignoutEnumerator = _Signouts.GetEnumerator
         FormatHeader(ReportHeader)
         FormatPageFooter(PageFooter)
         FormatPageHeader(PageHeader)
@@ -856,8 +862,7 @@ Public Class rptWorkSignouts
                 lblTimeInDetail.Text = _Signout.DateIn.ToString("hh:mm tt")
             End If
             lblHoursAmount.Text = _Signout.Hours
-            ' The hours total builds up with every formatted row. ReportStart resets only the page
-            ' number, so a second run on the same instance adds to the earlier totals.
+            ' The hours total builds up with every formatted row. ReportStart resets it for each run.
             _TotalHours += _Signout.Hours
         Else
             lblDateDetal.Text = _Signout.DateOut.Date.ToShortDateString
@@ -891,13 +896,17 @@ Public Class rptWorkSignouts
             ' Sign-outs for one resident should therefore come together, or that resident is
             ' fetched again for each run of rows.
             If _Resident Is Nothing OrElse Not _Resident.EntityID = _Signout.EntityID Then
-                ' The resident count only goes up when the resident is not yet in _Residents.
-                ' Residents already in that public list before the run are not counted.
+                ' The resident count goes up once per run for each resident this report loaded into
+                ' _Residents. Residents already in that public list before the report first ran are not counted.
                 If _Residents.Find(_Signout.EntityID) Is Nothing Then
                     _Residents.DBFind(False, FinancialEntityList.DBFindEnum.EntityID, _Signout.EntityID)
-                    _TotalResidents += 1
+                    _FetchedResidents.Add(_Signout.EntityID)
                 End If
                 _Resident = _Residents.Find(_Signout.EntityID)
+                If _FetchedResidents.Contains(_Signout.EntityID) AndAlso Not _RunResidents.Contains(_Signout.EntityID) Then
+                    _RunResidents.Add(_Signout.EntityID)
+                    _TotalResidents += 1
+                End If
             End If
 
         Else
