@@ -190,9 +190,8 @@ Public Class srptAllBondPaidSummary
             eArgs.EOF = False
             _Bond = _BondsEnumerator.Current
         Else
-            ' The full DateTime is compared here, while the check further down compares dates
-            ' only.
-            If _CurrentDate > _EndDate Then
+            ' Dates only are compared here, as in the check further down.
+            If _CurrentDate.Date > _EndDate.Date Then
                 eArgs.EOF = True
             Else
                 _Bond = Nothing
@@ -257,8 +256,8 @@ Public Class srptAllBondPaidSummary
                 _BondsEnumerator = tl.GetLockedEnumerator
 
                 For Each t As Transaction In BondPayments
-                    If _AgencyID = 0 _
-                            OrElse (tl.Find(t.OrigTransactionID).SecEntityID = _AgencyID) Then
+                    If t.OrigTransactionID <> 0 AndAlso (_AgencyID = 0 _
+                            OrElse (tl.Find(t.OrigTransactionID).SecEntityID = _AgencyID)) Then
                         ' A payment with no parent counts as cash. Otherwise the parent's Type and
                         ' BillType decide between cash and credit, and any other parent is left
                         ' out of both.
@@ -305,7 +304,7 @@ Public Class srptAllBondPaidSummary
                 Next
 
                 For Each t As Transaction In AddTransactions
-                    If _AgencyID = 0 OrElse (tl.Find(t.OrigTransactionID).SecEntityID = _AgencyID) Then
+                    If t.OrigTransactionID <> 0 AndAlso (_AgencyID = 0 OrElse (tl.Find(t.OrigTransactionID).SecEntityID = _AgencyID)) Then
                         Dim e As FinancialEntity
                         e = _Bondsmen.Find(t.PrimaryEntityID)
                         _BondsmanDetail += t.ClrAmount
