@@ -79,5 +79,8 @@ Public Class srptDebtPayments
          lblAmountOfContractPayments.Text = _PaymentCount & " Payment(s)"
       End If
       lblContractNumberTotalPayment.Text = MoneyFormat(_TotalPayment)
+      _PaymentCount = 0
+      _TotalPayment = 0
+      _Adjustments = False
    End Sub
 End Class
