@@ -13,6 +13,7 @@ Public Class srptDuplicateResidents
             ' Setting the list restarts the enumerator; it must be set before the report runs, or
             ' FetchData has nothing to enumerate.
             _ResidentEnumerator = _DuplicateResidents.GetEnumerator()
+            _Index = 0
         End Set
     End Property
 
