@@ -405,6 +405,9 @@ Public Class srptPayeesForBondNew
                 txtDepositorName.Left = lblReceiptNum.Left
                 txtDepositorAddress.Left = txtDepositorName.Left + txtDepositorName.Width
                 txtTransType.Visible = False
+                txtDOB.Visible = False
+                txtDL.Visible = False
+                txtPhoneNumber.Visible = False
             End If
         End Set
 
@@ -430,9 +433,9 @@ Public Class srptPayeesForBondNew
         End Set
     End Property
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format
-        ' FetchData may leave no detail for an add. Such a row keeps whatever text the controls
-        ' already hold.
-        If _AddTrans Is Nothing Or _TransDetail Is Nothing Then
+        ' FetchData may leave no detail for an add with a parent. Such a row keeps whatever text
+        ' the controls already hold.
+        If _AddTrans Is Nothing OrElse (_TransDetail Is Nothing AndAlso _AddTrans.ParentTransactionID <> 0) Then
             Exit Sub
         End If
 
@@ -455,6 +458,7 @@ Public Class srptPayeesForBondNew
             'address is "Bond paid with resident funds"
             txtDepositorAddress.Text = "Bond paid with resident funds."
             txtTransType.Text = "Resident Funds"
+            txtTransType.Visible = Not _ShowNameAndAddressOnly
             ' Clear these so the previous row's depositor values are not printed again on this
             ' row.
             txtDOB.Text = String.Empty
@@ -481,6 +485,7 @@ Public Class srptPayeesForBondNew
             'only show parent trans
             If Not _ParentTrans Is Nothing Then
                 txtTransType.Text = _ParentTrans.DisplayAddType
+                txtTransType.Visible = Not _ShowNameAndAddressOnly
             Else
                 txtTransType.Visible = False
             End If
