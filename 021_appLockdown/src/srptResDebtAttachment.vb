@@ -256,6 +256,7 @@ Public Class srptResDebtAttachment
         Dim tmpInt As Integer
 
         If _Transaction Is Nothing = False Then
+            Detail.Visible = True
             lblReceipt.Text = _Transaction.TransactionID
             lblBillAmount.Text = MoneyFormat(_Transaction.WriteAmount)
             ' The amount total takes every transaction, including types whose rows are hidden
