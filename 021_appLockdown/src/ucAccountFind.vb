@@ -53,13 +53,13 @@ Partial Public Class ucAccountFind
     ''' </summary>
     Public Sub CreateMenu()
         mnuAcctFind.MenuItems.Clear()
-        _mnuMergedAccounts.Checked = False
+        _mnuMergedAccounts.Checked = Me._DisplayMerged
         _mnuMergedAccounts.Index = 2
         _mnuMergedAccounts.Text = "Merged Accounts"
-        _mnuFuzzySearch.Checked = False
+        _mnuFuzzySearch.Checked = Me._FuzzySearch
         _mnuFuzzySearch.Index = 3
         _mnuFuzzySearch.Text = "Sounds Like Search"
-        _mnuRestrictedAccounts.Checked = False
+        _mnuRestrictedAccounts.Checked = Me._bShowAllAccounts
         _mnuRestrictedAccounts.Index = 4
         _mnuRestrictedAccounts.Text = "Search All Facilities"
 
@@ -258,6 +258,9 @@ Partial Public Class ucAccountFind
         End Get
         Set(ByVal Value As Boolean)
             Me._bExcludeMergedAccounts = Value
+            If Not Me._bContextMenuDisabled Then
+                Me.CreateMenu()
+            End If
         End Set
     End Property
 
