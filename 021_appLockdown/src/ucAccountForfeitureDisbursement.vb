@@ -51,6 +51,8 @@ Public Class ucAccountForfeitureDisbursement
 
     Private Sub UpdateTransactions()
         Try
+            ' With no bank account chosen yet there is nothing to list; picking one loads its rows.
+            If _BankAccount Is Nothing Then Exit Try
             Transactions.DBFind(True,
                                 TransactionList.DBFindEnum.DBFind_ViewForfiedTransactions_AN,
                                 GlobalSettings.UserOptions.ForfeitureEntityID)
@@ -59,7 +61,8 @@ Public Class ucAccountForfeitureDisbursement
 
             BindGrid()
         Catch ex As Exception
-            Console.WriteLine(ex.ToString())
+            LogToLog4Net(ex.Message, EventLogType.Error, Log4NetLog)
+            MsgBox("Unable to load forfeiture transactions: " & ex.Message, MsgBoxStyle.OkOnly, "Exception")
         End Try
         ' Cleared even when the lookup fails, since the grid rows were rebound. Callers reset
         ' TotalAmount themselves.
@@ -175,7 +178,9 @@ Public Class ucAccountForfeitureDisbursement
         UpdateDisplayAmount()
         ' The next check number follows the last one used on this account, for example 1042 gives
         ' 1043.
-        txtCheckNumber.Text = GlobalSettings.UserOptions.CheckNumberLast(_BankAccount.BankAccountID) + 1
+        If _BankAccount IsNot Nothing Then
+            txtCheckNumber.Text = GlobalSettings.UserOptions.CheckNumberLast(_BankAccount.BankAccountID) + 1
+        End If
         txtComment.Text = String.Empty
     End Sub
 
