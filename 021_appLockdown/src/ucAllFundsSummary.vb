@@ -164,7 +164,8 @@ Public Class ucAllFundsSummary
 
         'if cell text is an Integer, active cell is not in "FundName" and cell text is not empty
         Dim cellIntScratch As Integer
-        ' Text that is not an integer restores the value captured on entry.
+        ' In the percent and priority columns, text that is not an integer restores the value
+        ' captured on entry.
         If Integer.TryParse(gridFunds1.ActiveCell.Text, cellIntScratch) AndAlso Not gridFunds1.ActiveCell.Column Is gridFunds1.DisplayLayout.Bands(0).Columns("FundName") AndAlso Not gridFunds1.ActiveCell.Text = "" Then
 
             Dim uRow As Infragistics.Win.UltraWinGrid.UltraGridRow = gridFunds1.ActiveRow
@@ -175,9 +176,10 @@ Public Class ucAllFundsSummary
                 newCellVal = CInt(gridFunds1.ActiveCell.Text)
             End If
 
-            ' A change counts only when the value differs and neither the old nor the new value is
-            ' 0, so edits to or from 0 are not marked red and are not offered to debts.
-            If (newCellVal = oldCellVal) = False And oldCellVal <> 0 And newCellVal <> 0 Then
+            ' A change counts only when the value differs and either neither the old nor the new
+            ' value is 0 or the new value is negative, so other edits to or from 0 are not marked
+            ' red and are not offered to debts.
+            If (newCellVal = oldCellVal) = False And ((oldCellVal <> 0 And newCellVal <> 0) Or newCellVal < 0) Then
 
                 If Not oldCellVal.Equals(newCellVal) Then
                     cellModified = True
@@ -254,7 +256,11 @@ Public Class ucAllFundsSummary
                         End If
 
                         For Each trans As Transaction In collectingDebts
-                            percentList.Add(CInt(trans.CollectPercent))
+                            If updatePriority Then
+                                percentList.Add(CInt(trans.CollectPriority))
+                            Else
+                                percentList.Add(CInt(trans.CollectPercent))
+                            End If
                         Next
 
                         ' Example: the fund's debts collect at 10 and 20 and the new value is 15,
@@ -267,7 +273,7 @@ Public Class ucAllFundsSummary
                 End If
             End If
 
-        Else
+        ElseIf gridFunds1.ActiveCell.Column Is gridFunds1.DisplayLayout.Bands(0).Columns("CollectPercent") OrElse gridFunds1.ActiveCell.Column Is gridFunds1.DisplayLayout.Bands(0).Columns("CollectPercentInitial") OrElse gridFunds1.ActiveCell.Column Is gridFunds1.DisplayLayout.Bands(0).Columns("CollectPriority") Then
             gridFunds1.ActiveCell.Value = oldCellVal
         End If
 
