@@ -1332,7 +1332,9 @@ Public Class rptINVCustomerProductInvoice
         lblIsVoided.Visible = _Invoice.IsVoided
         ' A readable image at the logo path is loaded directly. If a path is set but not readable
         ' there, the logo comes from the shared document store by priority.
-        If GlobalSettings.StationConfig.AllowSharedFolders AndAlso GlobalSettings.UserOptions.InvoiceLogoPath("") <> "" AndAlso IsValidImage(GlobalSettings.UserOptions.InvoiceLogoPath("")) Then
+        If picInvoiceLogo.Image IsNot Nothing Then
+            ' The logo loaded for the first invoice serves every later one.
+        ElseIf GlobalSettings.StationConfig.AllowSharedFolders AndAlso GlobalSettings.UserOptions.InvoiceLogoPath("") <> "" AndAlso IsValidImage(GlobalSettings.UserOptions.InvoiceLogoPath("")) Then
             picInvoiceLogo.Image = System.Drawing.Image.FromFile(GlobalSettings.UserOptions.InvoiceLogoPath(""))
         ElseIf GlobalSettings.StationConfig.AllowSharedFolders AndAlso GlobalSettings.UserOptions.InvoiceLogoPath("") <> "" Then
             LogoStream = SharedDocument.GetDataByNameAndTypeAndPriority(SharedDocument.GenericTemplateFileNames.InvoiceLogoImage, SharedDocument.FileTypes.GenericTemplate, GlobalSettings.UserOptions.InvoiceLogoPathPriority())
