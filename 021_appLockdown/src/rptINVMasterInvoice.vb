@@ -107,7 +107,9 @@ Public Class rptINVMasterInvoice
 
 		Dim Customer As libLockdown.FinancialEntity
 
-		If libLockdown.Globals.GlobalSettings.StationConfig.AllowSharedFolders AndAlso libLockdown.Globals.GlobalSettings.UserOptions.InvoiceLogoPath("") <> "" AndAlso modGeneral.IsValidImage(libLockdown.Globals.GlobalSettings.UserOptions.InvoiceLogoPath("")) Then
+		If picInvoiceLogo.Image IsNot Nothing Then
+			' The logo loaded for the first group serves every later one.
+		ElseIf libLockdown.Globals.GlobalSettings.StationConfig.AllowSharedFolders AndAlso libLockdown.Globals.GlobalSettings.UserOptions.InvoiceLogoPath("") <> "" AndAlso modGeneral.IsValidImage(libLockdown.Globals.GlobalSettings.UserOptions.InvoiceLogoPath("")) Then
 			' A file path that holds a valid image is loaded directly. A set path that does not is
 			' replaced by the shared logo document.
 			picInvoiceLogo.Image = Drawing.Image.FromFile(libLockdown.Globals.GlobalSettings.UserOptions.InvoiceLogoPath(""))
@@ -174,6 +176,8 @@ Public Class rptINVMasterInvoice
 			lblRemitLabel.Visible = False
 			lblRemitAddress.Visible = False
 		Else
+			lblRemitLabel.Visible = True
+			lblRemitAddress.Visible = True
 			lblRemitAddress.Text = CompanyContact.DisplayName & Chr(13) & Chr(10) & CompanyContact.DisplayMultiLineBusAddr(True, False, False)
 		End If
 
