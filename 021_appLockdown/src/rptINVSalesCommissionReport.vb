@@ -5,15 +5,14 @@ Partial Public Class rptINVSalesCommissionReport
     Inherits GrapeCity.ActiveReports.SectionReport
 
     ''' <summary>
-    ''' Totals are Integers. VB checks arithmetic by default, so a running sum that passes
-    ''' 2,147,483,647 raises an OverflowException instead of wrapping.
+    ''' Totals are Longs like the row figures they sum, so a large report's totals do not overflow.
     ''' </summary>
-    Private _TotalSales As Integer
-    Private _TotalGrossSales As Integer
-    Private _TotalTaxableSales As Integer
+    Private _TotalSales As Long
+    Private _TotalGrossSales As Long
+    Private _TotalTaxableSales As Long
     ''' <summary>
-    ''' Each rounded total has a Double twin that holds the unrounded running sum. If an Integer
-    ''' total is filled from its twin by CInt or implicit conversion, VB rounds halves to even, so
+    ''' Each rounded total has a Double twin that holds the unrounded running sum. If a Long
+    ''' total is filled from its twin by CLng or implicit conversion, VB rounds halves to even, so
     ''' 2.5 becomes 2 and 3.5 becomes 4.
     ''' </summary>
     Private _TotalTaxableSalesUnrounded As Double
@@ -21,24 +20,24 @@ Partial Public Class rptINVSalesCommissionReport
     Private _TotalTax2Unrounded As Double
     Private _TotalTax3Unrounded As Double
     Private _TotalTax4Unrounded As Double
-    Private _TotalTax1 As Integer
-    Private _TotalTax2 As Integer
-    Private _TotalTax3 As Integer
-    Private _TotalTax4 As Integer
+    Private _TotalTax1 As Long
+    Private _TotalTax2 As Long
+    Private _TotalTax3 As Long
+    Private _TotalTax4 As Long
     Private _TotalWebTax1Unrounded As Double
     Private _TotalWebTax2Unrounded As Double
     Private _TotalWebTax3Unrounded As Double
     Private _TotalWebTax4Unrounded As Double
-    Private _TotalWebTax1 As Integer
-    Private _TotalWebTax2 As Integer
-    Private _TotalWebTax3 As Integer
-    Private _TotalWebTax4 As Integer
-    Private _TotalTaxExempt As Integer
-    Private _TotalCommissionExempt As Integer
-    Private _TotalCommissionable As Integer
+    Private _TotalWebTax1 As Long
+    Private _TotalWebTax2 As Long
+    Private _TotalWebTax3 As Long
+    Private _TotalWebTax4 As Long
+    Private _TotalTaxExempt As Long
+    Private _TotalCommissionExempt As Long
+    Private _TotalCommissionable As Long
     Private _TotalCommissionableUnrounded As Double
     Private _TotalCommissionCollectedUnrounded As Double
-    Private _TotalCommissionCollected As Integer
+    Private _TotalCommissionCollected As Long
     ''' <summary>
     ''' These fields are Nothing until assigned, so any member read on them before assignment throws
     ''' a NullReferenceException.
