@@ -1161,11 +1161,13 @@ end2:
                     ' TransactionID. Changing this order changes which rows a balance includes.
                     If je.AccountID = acct.AccountID And (je.DatePosted > Transaction.DatePosted And je.TransactionID <> Transaction.TransactionID Or
                         je.DatePosted = Transaction.DatePosted And je.TransactionID > Transaction.TransactionID) Then
-                        ' Only entries of the matching main checking subaccount move lBalance.
-                        ' Payroll and bank-account entries go into lBankAdjustments, with the sign
-                        ' reversed, and only when the Main balance is asked for.
+                        ' Entries of the accounts whose balances form the base above (the matching
+                        ' main checking subaccount and the fund balance) move lBalance. Resident
+                        ' debt entries go into lBankAdjustments, with the sign reversed, and only
+                        ' when the Main balance is asked for.
                         If (acct.AccountNumber = AccountList.AccountType.LIAB_RESIDENT_BALANCES AndAlso _
-                            AccountList.Find(AccountList.FindEnum.ByID, je.AccountID).SubAccountKey = SubAccountKey) Then
+                            AccountList.Find(AccountList.FindEnum.ByID, je.AccountID).SubAccountKey = SubAccountKey) Or _
+                            acct.AccountNumber = AccountList.AccountType.LIAB_FUND_BALANCE Then
                             lBalance -= je.DBAmount
                             lBalance += je.CRAmount
                         ElseIf SubAccountKey = ResidentBalanceType.ResidentBalanceTypeEnum.Main Then
