@@ -393,10 +393,10 @@ Public Class rptResTransextraSimple
                     If jEntry.AccountID = Acct.AccountID And
                     ((jEntry.DatePosted > Transaction.DatePosted And jEntry.TransactionID <> Transaction.TransactionID) _
                     Or (jEntry.DatePosted = Transaction.DatePosted And jEntry.TransactionID > Transaction.TransactionID)) Then
-                        ' On spending accounts, later credits are removed and later debits are
-                        ' added back. Other accounts (the juvenile fund here) use the opposite
-                        ' sign, so each Balance keeps its own direction.
-                        If Acct.AccountNumber = AccountList.AccountType.LIAB_RESIDENT_BALANCES Then
+                        ' On the accounts that feed AddSpending (2000 and 2100), later credits are
+                        ' removed and later debits are added back. The debt account (1200) uses the
+                        ' opposite sign, so each Balance keeps its own direction.
+                        If Acct.AccountNumber = AccountList.AccountType.LIAB_RESIDENT_BALANCES Or Acct.AccountNumber = AccountList.AccountType.LIAB_FUND_BALANCE Then
                             If Not (SpecificBankAccounts) OrElse BankAccounts.Find(BankAccountList.FindEnum.ByID, Acct.BankAccountID) IsNot Nothing Then
                                 AddBalance -= jEntry.DBAmount
                                 AddBalance += jEntry.CRAmount
