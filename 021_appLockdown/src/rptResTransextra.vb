@@ -874,11 +874,15 @@ Public Class rptResTransextra
                 If Globals.GlobalSettings.UserOptions.ResidentPhotosEnabled("") Then
                     If Globals.GlobalSettings.StationConfig.AllowSharedFolders Then
                         If _Resident.PhotoFile.Length > 0 Then
-                            picResident.Image = New Bitmap(System.IO.Path.Combine(Globals.GlobalSettings.UserOptions.PhotoFolder(""), _Resident.PhotoFile))
+                            Using bmp As New Bitmap(System.IO.Path.Combine(Globals.GlobalSettings.UserOptions.PhotoFolder(""), _Resident.PhotoFile))
+                                picResident.Image = New Bitmap(bmp)
+                            End Using
                         Else
                             ' With no photo file on record, the photo is looked up as the booking
                             ' ID plus ".jpg".
-                            picResident.Image = New Bitmap(System.IO.Path.Combine(Globals.GlobalSettings.UserOptions.PhotoFolder(""), _Resident.BookingID & ".jpg"))
+                            Using bmp As New Bitmap(System.IO.Path.Combine(Globals.GlobalSettings.UserOptions.PhotoFolder(""), _Resident.BookingID & ".jpg"))
+                                picResident.Image = New Bitmap(bmp)
+                            End Using
                         End If
                     Else
                         If _Resident.PhotoFile.Length > 0 Then
