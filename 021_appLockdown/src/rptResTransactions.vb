@@ -763,10 +763,14 @@ Public Class rptResTransactions
                     If GlobalSettings.StationConfig.AllowSharedFolders Then
                         ' An empty PhotoFile falls back to the booking ID plus ".jpg".
                         If _Resident.PhotoFile.Length > 0 Then
-                            picResident.Image = New Bitmap(IO.Path.Combine(GlobalSettings.UserOptions.PhotoFolder, _Resident.PhotoFile))
+                            Using bmp As New Bitmap(IO.Path.Combine(GlobalSettings.UserOptions.PhotoFolder, _Resident.PhotoFile))
+                                picResident.Image = New Bitmap(bmp)
+                            End Using
 
                         Else
-                            picResident.Image = New Bitmap(IO.Path.Combine(GlobalSettings.UserOptions.PhotoFolder, _Resident.BookingID & ".jpg"))
+                            Using bmp As New Bitmap(IO.Path.Combine(GlobalSettings.UserOptions.PhotoFolder, _Resident.BookingID & ".jpg"))
+                                picResident.Image = New Bitmap(bmp)
+                            End Using
                         End If
                     Else
                         If _Resident.PhotoFile.Length > 0 Then
