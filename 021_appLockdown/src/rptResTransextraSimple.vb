@@ -203,11 +203,15 @@ Public Class rptResTransextraSimple
                     If GlobalSettings.StationConfig.AllowSharedFolders Then
                         ' If using shared folders not SQL server, load the tim images if the photo file is known
                         If (_Resident.PhotoFile.Length > 0) Then
-                            picResident.Image = New Bitmap(Path.Combine(GlobalSettings.UserOptions.PhotoFolder(""), _Resident.PhotoFile))
+                            Using bmp As New Bitmap(Path.Combine(GlobalSettings.UserOptions.PhotoFolder(""), _Resident.PhotoFile))
+                                picResident.Image = New Bitmap(bmp)
+                            End Using
                         Else ' This is for legacy residents that did not have a link to the photoid in the db
                             ' Without a stored photo file name, the photo is looked up as
                             ' BookingID plus ".jpg".
-                            picResident.Image = New Bitmap(Path.Combine(GlobalSettings.UserOptions.PhotoFolder(""), _Resident.BookingID & ".jpg"))
+                            Using bmp As New Bitmap(Path.Combine(GlobalSettings.UserOptions.PhotoFolder(""), _Resident.BookingID & ".jpg"))
+                                picResident.Image = New Bitmap(bmp)
+                            End Using
                         End If
                     Else
                         If (_Resident.PhotoFile.Length > 0) Then
