@@ -475,7 +475,7 @@ Public Class rptResidentBalanceRoster
                         bResidentIsNonActive = True
                     End If
                     lblAmount.Text = MoneyFormat(lngIndigentBalance)
-                    _TotalAmount += lngIndigentBalance
+                    If _ShowZeroAmounts Or Not bResidentIsNonActive Then _TotalAmount += lngIndigentBalance
                 Else
                     If lngMasterBalance = 0 Then
                         bResidentIsNonActive = True
@@ -486,7 +486,7 @@ Public Class rptResidentBalanceRoster
             End If
 
             ' Rows flagged empty are hidden unless ShowZeroAmounts is on. Their amounts have
-            ' already been added to the totals above.
+            ' already been added to the totals above, except the indigent balance, which they leave out.
             If _ShowZeroAmounts = False And bResidentIsNonActive = True Then
                 Detail.Visible = False
             End If
