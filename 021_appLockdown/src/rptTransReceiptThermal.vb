@@ -202,10 +202,9 @@ Public Class rptTransReceiptThermal
                 _MainTransaction = _Transaction
             End If
             If _WindowReceipt = True Then
-                ' A window receipt ends at the first child transaction, so only the leading parent
-                ' rows print.
+                ' A window receipt skips child transactions, so only the parent rows print.
                 If _Transaction.ParentTransactionID > 0 Then
-                    eArgs.EOF = True
+                    rptTransactions_FetchData(sender, eArgs)
                 Else
 
                 End If
@@ -353,7 +352,7 @@ Public Class rptTransReceiptThermal
                     Dim sFiles() As System.IO.FileInfo = SignaturePath.GetFiles(transDetail.SignatureGuid & ".dat")
                     If sFiles.Length > 0 Then
                         Dim sData As String
-                        Using FS As New System.IO.FileStream(sFiles(0).FullName, IO.FileMode.Open)
+                        Using FS As New System.IO.FileStream(sFiles(0).FullName, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
                             Dim SR As New System.IO.StreamReader(FS)
                             sData = SR.ReadToEnd
                             SR.Close()
