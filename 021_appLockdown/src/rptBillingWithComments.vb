@@ -274,9 +274,8 @@ Public Class rptBillingWithComments
             End If
 
 
-            ' Each transaction's user must be present in _Users, which is loaded when Transactions
-            ' is set.
-            txtUser.Text = _Users.Find(_Transaction.UserID).DisplayName
+            ' _Users is loaded when Transactions is set; a user not in it prints a blank name.
+            txtUser.Text = If(_Users.Find(_Transaction.UserID)?.DisplayName, "")
             lblDate.Text = _Transaction.DatePosted.ToShortDateString
 
             ' Only visible rows are added, so the footer matches the printed rows. For example,
