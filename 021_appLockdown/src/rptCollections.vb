@@ -1098,7 +1098,7 @@ Public Class rptCollections
                             lblUserHDR.Text = "Debt From"
                         End If
                     Else
-                        lblUser.Text = _Users.Find(_Transaction.UserID).DisplayName
+                        lblUser.Text = If(_Users.Find(_Transaction.UserID)?.DisplayName, "")
                     End If
 
                     lAmount = _Transaction.AdjustAmount(_Entity)
