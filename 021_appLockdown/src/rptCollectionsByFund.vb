@@ -1097,7 +1097,7 @@ Public Class rptCollectionsByFund
                 End If
 
 
-                lblUser.Text = _Users.Find(_Transaction.UserID).DisplayName
+                lblUser.Text = If(_Users.Find(_Transaction.UserID)?.DisplayName, "")
                 lblDate.Text = _Transaction.DatePosted.ToShortDateString
             End If
 
