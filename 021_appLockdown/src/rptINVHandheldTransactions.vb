@@ -156,7 +156,7 @@ Partial Public Class rptINVHandheldTransactions
         Dim TotalLine As Object = 0
 
         If _Transaction IsNot Nothing Then
-            lblUser.Text = _Users.Find(_Transaction.UserID).DisplayName
+            lblUser.Text = If(_Users.Find(_Transaction.UserID)?.DisplayName, "")
             Dim ReceiptNumber As Integer = _Transaction.ReceiptNumber
             lblLineDate.Text = _Transaction.DateSold
             _Entity = _Entities.Find(_Transaction.EntityID)
