@@ -1321,7 +1321,7 @@ Public Class rptInmatePayrollDetails
             dDays = _PayrollDetail.DaysPaid
 
             Me.lblJob.Text = _Job.Name & " - " & _JobPayGrade.Name
-            Me.lblUserName.Text = _Users.Find(_PayrollTransaction.UserID).UserName
+            Me.lblUserName.Text = If(_Users.Find(_PayrollTransaction.UserID)?.UserName, "")
             Me.lblReceiptID.Text = _PayrollTransaction.TransactionID
             Me.lblDate.Text = _PayrollTransaction.DatePosted.ToShortDateString
 
