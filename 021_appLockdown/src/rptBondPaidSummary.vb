@@ -1040,7 +1040,7 @@ Public Class rptBondPaidSummary
             _Bond = _BondsEnumerator.Current
         Else
             ' Ends the report once the day counter has passed EndDate.
-            If _CurrentDate > _EndDate Then
+            If _CurrentDate.Date > _EndDate.Date Then
                 eArgs.EOF = True
                 Exit Sub
             End If
@@ -1187,7 +1187,7 @@ Public Class rptBondPaidSummary
 
             '********* Loop through PAPER BONDS FOR THIS DATE registering the clrAmounts on the bonds *********
             For Each BondTransaction As Transaction In PDTransactions
-                If _AgencyID = 0 OrElse BondList.Find(BondTransaction.OrigTransactionID).SecEntityID = _AgencyID Then
+                If BondTransaction.OrigTransactionID <> 0 AndAlso (_AgencyID = 0 OrElse BondList.Find(BondTransaction.OrigTransactionID).SecEntityID = _AgencyID) Then
                     ' The bondsman must be among those loaded in ReportStart, since Entity.Name is
                     ' read without a check.
                     Entity = _Bondsmen.Find(BondTransaction.PrimaryEntityID)
