@@ -166,6 +166,29 @@ Public Class ReportScreenViewTests
     End Sub
 
     ''' <summary>
+    ''' Daily Money Receipts over two residents opened in cash, with $12.34 on 13 and $56.78 on 14
+    ''' March 2025: the later day, its one receipt the last of the list, prints its own row, as does
+    ''' the day before it.
+    ''' </summary>
+    <Fact>
+    Public Sub DailyMoneyReceiptsPrintTheLastDayAndTheDayBeforeIt()
+        Dim Name As String = "DMR" & Guid.NewGuid.ToString("N").Substring(0, 6)
+        Dim Receipts As New TransactionList
+        For Each Receipt As KeyValuePair(Of Date, Long) In {New KeyValuePair(Of Date, Long)(#3/13/2025 10:00:00 AM#, 1234), New KeyValuePair(Of Date, Long)(#3/14/2025 11:00:00 AM#, 5678)}
+            Dim Resident As New FinancialEntity With {.ResidentIDString = Name & Receipt.Key.Day, .BookingID = Name & Receipt.Key.Day, .Name = Name & Receipt.Key.Day,
+                                                      .LastName = Name & Receipt.Key.Day, .EntityGroup = FinancialEntity.EntityGroupEnum.Resident}
+            Resident.OpenEntity(Globals.GlobalSettings.Database, Receipt.Value, Transaction.AddTypeEnum.Cash, "", False, Receipt.Key, Receipt.Key, "", 0, 0, "", False, False)
+            Receipts.DBFind(False, TransactionList.DBFindEnum.ByEntityID_Primary, Resident.EntityID)
+        Next
+        ' The money receipts, as the report's caller finds them.
+        Receipts.ActivateFilter("TransactionType = " & CInt(Transaction.TransactionType.Add), "DatePosted ASC", DataViewRowState.CurrentRows)
+        Dim Report As New rptDailyCashDrawer With {.Transactions = Receipts, .Title = "Daily Money Receipts", .SubTitle = ""}
+        Report.Run()
+        Dim Lines As String() = String.Join(vbLf, Report.Document.Pages.Select(Function(Page) Page.GetText())).Split(CChar(vbLf))
+        Assert.True(Lines.Any(Function(l) l.Contains("12.34")) AndAlso Lines.Any(Function(l) l.Contains("56.78")) AndAlso Lines.Any(Function(l) l.Contains("69.12")), String.Join(vbLf, Lines))
+    End Sub
+
+    ''' <summary>
     ''' A fund's resident collections with comments on a site that shows neither social security
     ''' numbers nor locations on reports: the paying resident's row shows no social security number.
     ''' </summary>

@@ -97,6 +97,23 @@ Public Class ResidentBalanceReportTests
     End Sub
 
     ''' <summary>
+    ''' Duplicate Residents over two residents sharing a name and, after them, a resident whose name
+    ''' no one shares (the groups the resident report screen hands it): the pair is listed once.
+    ''' </summary>
+    <Fact>
+    Public Sub DuplicateResidentsListAPairOnce()
+        Dim Name As String = "DUP" & Guid.NewGuid.ToString("N").Substring(0, 6)
+        Dim Groups As New Dictionary(Of String, List(Of FinancialEntity))
+        Groups(Name) = {OpenSite.OpenEntity(Name, FinancialEntity.EntityGroupEnum.Resident, 0), OpenSite.OpenEntity(Name, FinancialEntity.EntityGroupEnum.Resident, 0)}.ToList
+        Groups("O" & Name) = {OpenSite.OpenEntity("O" & Name, FinancialEntity.EntityGroupEnum.Resident, 0)}.ToList
+        Dim Report As New rptDuplicateResidents With {.DuplicateSelectors = ucResBalancePrinting.DuplicateSelectors.Name, .Title = "Duplicate Residents", .SubTitle = ""}
+        Report.DuplicateResidents = Groups
+        Report.Run()
+        Dim Text As String = String.Join(vbLf, Report.Document.Pages.Select(Function(p) p.GetText()))
+        Assert.Equal(2, Text.Split(CChar(vbLf)).Count(Function(l) l.Contains(Name) AndAlso Not l.Contains("O" & Name)))
+    End Sub
+
+    ''' <summary>
     ''' The official certificate of a resident booked a year ago, over the default six months that
     ''' end today: the average monthly deposits are the deposits of those six months divided by about
     ''' six, not by the seven calendar months the window touches.
