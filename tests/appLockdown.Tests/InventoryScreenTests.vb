@@ -155,4 +155,98 @@ Public Class InventoryScreenTests
         End Try
     End Sub
 
+    ''' <summary>Opens an inventory location and receives the quantities into it, one product each, in the adjustment Adjustment.</summary>
+    Private Shared Function Stock(ByVal Name As String, ByVal Products As Product(), ByVal Units As Integer(), Optional ByRef Adjustment As Long = 0) As FinancialEntity
+        Dim Location As FinancialEntity = New FinancialEntityList().NewEntity
+        Location.Name = Name
+        Location.EntityGroup = FinancialEntity.EntityGroupEnum.Inventory
+        Location.IsActive = True
+        Location.OpenEntity(Globals.GlobalSettings.Database, 0L, Transaction.AddTypeEnum.Normal, "", False, Now, Now, "", 0L, 0L, False)
+        Dim Details As New InventoryDetailList
+        For i As Integer = 0 To Products.Length - 1
+            Dim ip As InventoryProduct = New InventoryProductList().NewInventoryProduct
+            ip.ProductID = Products(i).ProductID
+            ip.InventoryID = Location.EntityID
+            ip.DBNew()
+            Dim d As InventoryDetail = Details.NewInventoryDetail
+            d.ProductID = Products(i).ProductID
+            d.ProductOrderCode = Products(i).OrderCode
+            d.SalePiecesPerUnit = 1
+            d.UnitsReceived = Units(i)
+        Next
+        Adjustment = Details.InventoryAdjustment(Transaction.InventoryAdjustType.iatIncBeg, Globals.GlobalSettings.Database, Nothing, Location, 0, "", Now, Now, "", 0, 0)
+        Return Location
+    End Function
+
+    Private Shared Function NewProduct(ByVal Description As String) As Product
+        Dim p As Product = New ProductList().NewProduct
+        p.OrderCode = New Random(Guid.NewGuid.GetHashCode).Next(100000, 900000)
+        p.ShortDescription = Description
+        p.IsActive = True
+        p.GroupID = Globals.GlobalSettings.SiteProductGroups(0).GroupID
+        p.DBNew()
+        Return p
+    End Function
+
+    ''' <summary>
+    ''' Reports › Audit › Inventory End Value for two checked locations that both stock a product:
+    ''' its quantity is the stock of both, 17 and 5.
+    ''' </summary>
+    <Fact>
+    Public Sub TheInventoryEndValueCountsTheStockOfEachCheckedLocation()
+        Dim Name As String = "IEV" & Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+        Dim Soap As Product = NewProduct("SOAP " & Name)
+        Dim Locations As FinancialEntity() = {Stock("North " & Name, {Soap}, {17}), Stock("South " & Name, {Soap}, {5})}
+        ' The report lists the products whose on-hand column is not zero; no code of the program keeps it.
+        Soap.DataRow("QtyOnHand") = 22
+        Soap.DBUpdate()
+        Dim Window As New ScreenEntries
+        Try
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Audit"))
+            Dim Screen As Control = Window.TopScreen()
+            Dim List As CheckedListBox = MainWindowTests.Find(Of CheckedListBox)(Screen, "listInventoryLocations")
+            For i As Integer = 0 To List.Items.Count - 1
+                List.SetItemChecked(i, Locations.Any(Function(l) l.EntityID = CType(DirectCast(List.Items(i), Infragistics.Win.ValueListItem).DataValue, FinancialEntity).EntityID))
+            Next
+            For Each Box As CheckBox In ReportScreenViewTests.Boxes(Screen)
+                Box.Checked = Box.Name = "chkInventoryEndValue"
+            Next
+            Window.Watch(Sub() MainWindowTests.Find(Of Button)(Screen, "cmdView").PerformClick())
+            Dim Line As String = MainWindowTests.Find(Of GrapeCity.ActiveReports.Viewer.Win.Viewer)(Window.TopScreen(), "Viewer1").Document.Pages.SelectMany(Function(Page) Page.GetText().Split(CChar(vbLf))).Single(Function(l) l.Contains("SOAP " & Name))
+            Assert.Matches("SOAP " & Name & " +22 ", Line)
+        Finally
+            Window.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Inventory › Adjustments › View of an adjustment whose product was deactivated since: the
+    ''' report lists the product by its description.
+    ''' </summary>
+    <Fact>
+    Public Sub TheAdjustmentReportNamesAProductDeactivatedSince()
+        Dim Name As String = "ADJ" & Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+        Dim Comb As Product = NewProduct("COMB " & Name)
+        Dim Adjustment As Long
+        Stock("Store " & Name, {Comb}, {9}, Adjustment)
+        Comb.IsActive = False
+        Comb.DBUpdate()
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Window.OnDialog = ReportScreenTests.Record(Seen)
+        Try
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "InventoryAdjust"))
+            Dim Screen As Control = Window.TopScreen()
+            Dim Grid As Infragistics.Win.UltraWinGrid.UltraGrid = MainWindowTests.Find(Of Infragistics.Win.UltraWinGrid.UltraGrid)(Screen, "gridAdjustments")
+            Grid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) CLng(r.Cells("TransactionID").Value) = Adjustment).Selected = True
+            Window.Watch(Sub() ScreenEntries.ClickItem(Screen, MainWindowTests.Find(Of Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar)(Screen, "UltraExplorerBar1"), "ViewPO"))
+            Dim Top As Control = Window.TopScreen()
+            Assert.True(TypeOf Top Is ucReportViewer, String.Join("; ", Seen))
+            Dim Text As String = String.Join(" ", MainWindowTests.Find(Of GrapeCity.ActiveReports.Viewer.Win.Viewer)(Top, "Viewer1").Document.Pages.Select(Function(Page) Page.GetText()))
+            Assert.Contains("COMB " & Name, Text)
+        Finally
+            Window.Close()
+        End Try
+    End Sub
+
 End Class
