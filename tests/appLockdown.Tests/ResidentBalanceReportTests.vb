@@ -144,4 +144,64 @@ Public Class ResidentBalanceReportTests
         Assert.True(Average > 95D AndAlso Average <= 100D, Text)
     End Sub
 
+    ''' <summary>
+    ''' Debt Letters on the resident report screen, for residents of whom only one has a payment
+    ''' plan: each gets a letter, and the plan's payment is merged into the letter of its resident
+    ''' though a resident without a plan comes before him.
+    ''' </summary>
+    <Fact>
+    Public Sub DebtLettersMergeThePlanOfAResidentListedAfterOneWithoutAPlan()
+        Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 6)
+        Dim Fund As FinancialEntity = OpenSite.OpenEntity("DLF" & Tag, FinancialEntity.EntityGroupEnum.SiteFund, 0)
+        Dim NoPlan As FinancialEntity = OpenSite.OpenEntity("DLA" & Tag, FinancialEntity.EntityGroupEnum.Resident, 0)
+        Dim WithPlan As FinancialEntity = OpenSite.OpenEntity("DLB" & Tag, FinancialEntity.EntityGroupEnum.Resident, 0)
+        For Each r As FinancialEntity In {NoPlan, WithPlan}
+            r.BillInternal(Nothing, Fund, 4000, "Medical", Transaction.BillTypeEnum.SalesFees, CInt(OpenSite.Bank.BankAccountID), 0, Date.Now, Date.Now)
+        Next
+        Dim Address As Contact = New ContactList().NewContact
+        Address.EntityID = WithPlan.EntityID
+        Address.Type = Contact.ContactType.Primary
+        Address.DBNew()
+        Dim Plan As PaymentPlan = New PaymentPlanList().NewPaymentPlan
+        Plan.EntityID = CInt(WithPlan.EntityID)
+        Plan.PaymentAmount = 1234
+        Plan.DatePlanStart = Date.Today
+        Plan.DayDue = 1
+        Plan.InmateContactID = CInt(Address.ContactID)
+        Plan.InitialDebtAmount = 4000
+        Plan.IsConfirmed = True
+        Plan.DBUpdate()
+        Dim Template As String = Path.Combine(Path.GetTempPath, "DebtLetter" & Tag & ".rtf")
+        File.WriteAllText(Template, "{\rtf1 Letter to !ResLastName: plan payment !PlanPayment.}")
+        Dim SavedHeader As String = Globals.GlobalSettings.UserOptions.DebtLetter2HeaderFile
+        Globals.GlobalSettings.UserOptions.DebtLetter2HeaderFile = Template
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Window.OnDialog = ReportScreenTests.Record(Seen)
+        Try
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "ResidentReports"))
+            Dim Screen As Control = Window.TopScreen()
+            Assert.IsType(Of ucResBalancePrinting)(Screen)
+            ' Current residents, by name: NoPlan's letter comes first.
+            MainWindowTests.Find(Of UltraComboEditor)(Screen, "cmbListType").SelectedIndex = 1
+            MainWindowTests.Find(Of UltraOptionSet)(Screen, "optSort").CheckedIndex = 1
+            MainWindowTests.Find(Of UltraCheckEditor)(Screen, "chkDebtLetters").Checked = True
+            Window.Watch(Sub() MainWindowTests.Find(Of Button)(Screen, "cmdView").PerformClick())
+
+            Dim Viewer As Control = Window.TopScreen()
+            Assert.True(TypeOf Viewer Is ucReportViewer AndAlso Seen.Count = 0, "View showed " & If(Viewer Is Nothing, "nothing", Viewer.GetType.Name) & " " & String.Join("; ", Seen))
+            Dim Lines As String() = String.Join(vbLf, MainWindowTests.Find(Of Viewer)(Viewer, "Viewer1").Document.Pages.Select(Function(p) p.GetText())).Split(CChar(vbLf))
+            Dim Text As String = String.Join(vbLf, Lines)
+            Assert.True(Lines.Any(Function(l) l.Contains("Letter to " & NoPlan.LastName & ": plan payment !PlanPayment")), Text)
+            Assert.True(Lines.Any(Function(l) l.Contains("Letter to " & WithPlan.LastName & ": plan payment") AndAlso l.Contains("12.34")), Text)
+        Finally
+            Globals.GlobalSettings.UserOptions.DebtLetter2HeaderFile = SavedHeader
+            File.Delete(Template)
+            While Window.MainForm.DisplayStack.IsDisplayActive
+                Window.MainForm.DisplayStack.CloseScreen()
+            End While
+            Window.Close()
+        End Try
+    End Sub
+
 End Class
