@@ -51,6 +51,50 @@ Public Class ResidentBalanceReportTests
     End Sub
 
     ''' <summary>
+    ''' The balance roster of the current residents by housing: a resident below zero is listed with
+    ''' his balance, also when the resident before him in his housing has nothing and is left out.
+    ''' </summary>
+    <Fact>
+    Public Sub BalanceRosterListsAResidentBelowZeroAfterOneLeftOut()
+        Dim Name As String = "BRZ" & Guid.NewGuid.ToString("N").Substring(0, 6)
+        Dim Fund As FinancialEntity = OpenSite.OpenEntity("F" & Name, FinancialEntity.EntityGroupEnum.SiteFund, 0)
+        Dim Empty As FinancialEntity = OpenSite.OpenEntity("A" & Name, FinancialEntity.EntityGroupEnum.Resident, 0)
+        Dim Owing As FinancialEntity = OpenSite.OpenEntity("B" & Name, FinancialEntity.EntityGroupEnum.Resident, 0)
+        For Each Resident As FinancialEntity In {Empty, Owing}
+            Resident.Location1 = "Z" & Name
+            Resident.AllowNegativeBalance = Resident Is Owing
+            Resident.DBUpdate()
+        Next
+        Owing.BillInternal(Nothing, Fund, 250, "Soap", Transaction.BillTypeEnum.SalesFees, CInt(OpenSite.Bank.BankAccountID), 0, Date.Now, Date.Now)
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Window.OnDialog = ReportScreenTests.Record(Seen)
+        Try
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "ResidentReports"))
+            Dim Screen As Control = Window.TopScreen()
+            MainWindowTests.Find(Of UltraComboEditor)(Screen, "cmbListType").SelectedIndex = 1
+            MainWindowTests.Find(Of CheckBox)(Screen, "chkBalanceByID").Checked = False
+            MainWindowTests.Find(Of CheckBox)(Screen, "chkBalanceRoster").Checked = True
+            Try
+                Window.Watch(Sub() MainWindowTests.Find(Of Button)(Screen, "cmdView").PerformClick())
+            Finally
+                MainWindowTests.Find(Of CheckBox)(Screen, "chkBalanceRoster").Checked = False
+            End Try
+            Dim Viewer As Control = Window.TopScreen()
+            Assert.True(TypeOf Viewer Is ucReportViewer, "View showed " & If(Viewer Is Nothing, "nothing", Viewer.GetType.Name) & " " & String.Join("; ", Seen))
+            Dim Text As String = String.Join(vbLf, MainWindowTests.Find(Of Viewer)(Viewer, "Viewer1").Document.Pages.Select(Function(p) p.GetText()))
+            Dim Line As String = Text.Split(CChar(vbLf)).FirstOrDefault(Function(l) l.Contains("B" & Name))
+            Assert.True(Line IsNot Nothing, Text)
+            Assert.Contains("2.50", Line)
+        Finally
+            While Window.MainForm.DisplayStack.IsDisplayActive
+                Window.MainForm.DisplayStack.CloseScreen()
+            End While
+            Window.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Last Month on the resident report screen, picked where dates are written day first (en-GB),
     ''' sets the range to the first and the last day of last month.
     ''' </summary>
