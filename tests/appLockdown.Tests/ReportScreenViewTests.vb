@@ -126,6 +126,49 @@ Public Class ReportScreenViewTests
     End Sub
 
     ''' <summary>
+    ''' Reports › Audit › Transaction Voids over a bill that an internal user (as a database upgrade
+    ''' acts as) wrote and voided today: the report's user list holds no internal user, and the
+    ''' report still shows the voided bill.
+    ''' </summary>
+    <Fact>
+    Public Sub TheTransactionVoidsReportShowsAVoidByAnInternalUser()
+        Dim Name As String = "TVI" & Guid.NewGuid.ToString("N").Substring(0, 6)
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity(Name, FinancialEntity.EntityGroupEnum.Resident, 1000)
+        Dim Fund As FinancialEntity = OpenSite.OpenEntity("F" & Name, FinancialEntity.EntityGroupEnum.SiteFund, 0)
+        Dim Admin As User = Globals.GlobalSettings.CurrentUser
+        Dim Internal As New User With {.UserName = Name, .FirstName = "Lockdown", .LastName = "User", .Password = "Secret#2026", .IsInternal = True, .IsActive = True}
+        Internal.SetSecurity(User.UserAccessFlag.IsAdmin, True)
+        Internal.DBNew(Nothing)
+        Globals.GlobalSettings.CurrentUser = Internal
+        Try
+            Dim Bills As New TransactionList
+            Bills.DBFind(True, TransactionList.DBFindEnum.TransactionByID, Resident.BillInternal(Nothing, Fund, 400, "Haircut " & Name, Transaction.BillTypeEnum.SalesFees, CInt(OpenSite.Bank.BankAccountID), 0, Date.Now, Date.Now))
+            Bills(0).Void(Nothing, "Billed twice")
+        Finally
+            Globals.GlobalSettings.CurrentUser = Admin
+        End Try
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Window.OnDialog = ReportScreenTests.Record(Seen)
+        Try
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Audit"))
+            Dim Screen As Control = Window.TopScreen()
+            For Each Box As CheckBox In Boxes(Screen)
+                Box.Checked = Box.Name = "chkTransactionVoids"
+            Next
+            Window.Watch(Sub() MainWindowTests.Find(Of Button)(Screen, "cmdView").PerformClick())
+            Assert.Empty(Seen)
+            Dim Text As String = String.Join(" ", MainWindowTests.Find(Of GrapeCity.ActiveReports.Viewer.Win.Viewer)(Window.TopScreen(), "Viewer1").Document.Pages.Select(Function(Page) Page.GetText()))
+            Assert.Contains("Haircut " & Name, Text)
+        Finally
+            While Window.MainForm.DisplayStack.IsDisplayActive
+                Window.MainForm.DisplayStack.CloseScreen()
+            End While
+            Window.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The PRITANIX cash disbursements report on a machine whose dates read day first (English, UK),
     ''' over two residents opened with $12.34 each, one on 13 and one on 14 March 2025: each prints
     ''' under its own day, each day's total is its own 12.34.
