@@ -4,8 +4,9 @@ Imports System.Text.RegularExpressions
 ''' <summary>
 ''' Report screens' View buttons whose reports stopped before: the resident debt billing, account
 ''' invoices, credits and debit time reports of a fund (whose finds TransactionList lacked), the
-''' resident debt reports, the check listing, receipt by type, pay stub and sales tax reports, and
-''' the user reports' searches by user, each showing a row made here where it has one.
+''' resident debt reports, the check listing, receipt by type, pay stub, unpaid pay stub (of a job
+''' made inactive) and sales tax reports, and the user reports' searches by user, each showing a row
+''' made here where it has one.
 ''' </summary>
 <Collection("Program")>
 Public Class MoreReportViewTests
@@ -40,6 +41,24 @@ Public Class MoreReportViewTests
         Detail.DBNew()
         Fund.GetOpenInvoice(Globals.GlobalSettings.Database, False, True, False, False, "", Nothing, Date.Now, Date.Now, BankID, 0)
 
+        ' A worker owed pay for a job made inactive since he was assigned to it.
+        Dim Worker As FinancialEntity = OpenSite.OpenEntity("W" & Name, FinancialEntity.EntityGroupEnum.Resident, 0)
+        Dim Job As ResidentWorkerJob = New ResidentWorkerJobList().NewResidentWorkerJob
+        Job.Name = "J" & Name
+        Job.IsActive = True
+        Job.FacilityID = Globals.GlobalSettings.CurrentFacility.FacilityID
+        Job.DBNew()
+        Dim Grade As JobPayGrade = New JobPayGradesList().NewJobPayGrades
+        Grade.JobID = Job.ResidentWorkerJobID
+        Grade.Name = "G" & Name
+        Grade.IsActive = True
+        Grade.DBNew()
+        Dim Assignment As JobAssignment = Worker.CreateJobAssignment(Job, Grade, Job.FacilityID)
+        Assignment.UnpaidDaysWorked = 2
+        Assignment.DBNew(Nothing)
+        Job.IsActive = False
+        Job.DBUpdate()
+
         ' The debit time summary reports on the site's phone card fund.
         Dim PhoneCardFund As Integer = Globals.GlobalSettings.UserOptions.PhoneCardFund
         Globals.GlobalSettings.UserOptions.PhoneCardFund = CInt(Fund.EntityID)
@@ -56,6 +75,7 @@ Public Class MoreReportViewTests
                                           "Fund Reports|ucFundPrinting|chkCurrentResidentDebt|C|D" & Name, "Fund Reports|ucFundPrinting|chkFormerResidentDebt|C|X" & Name,
                                           "Audit|ucAuditPrinting|chkCheckListing||Check", "Audit|ucAuditPrinting|chkReceiptByType||" & Name,
                                           "Payroll Reports|ucPayrollReports|chkPayStub||Pay Stub", "Payroll Reports|ucPayrollReports|chkPayStubByHousing||Pay Stub",
+                                          "Payroll Reports|ucPayrollReports|chkUnpaidPayStubs||W" & Name,
                                           "UserReports|ucUserReports|chkUserAuthentications|-|Sign", "UserReports|ucUserReports|chkMoneyReceipts||" & Name,
                                           "UserReports|ucUserReports|chkBilling||D" & Name, "UserReports|ucUserReports|chkCashDisbursements||Cash",
                                           "UserReports|ucUserReports|chkChecks||Check",
