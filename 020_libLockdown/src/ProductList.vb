@@ -131,11 +131,12 @@ Public Class ProductList
     End Function
 
     ''' <summary>
-    ''' The IDs of the products at positions FirstIndex up to (not including) LastIndex, as an IN list.
+    ''' The IDs of the products at positions FirstIndex through LastIndex, as an IN list. Positions count
+    ''' from 1, as the reports' product counters do when they fetch the next batch.
     ''' </summary>
     Public Function BuildProductIDListForRange(ByVal FirstIndex As Integer, ByVal LastIndex As Integer) As String
         Dim sb As New System.Text.StringBuilder("(-1")
-        For i As Integer = Math.Max(0, FirstIndex) To Math.Min(LastIndex, Count) - 1
+        For i As Integer = Math.Max(0, FirstIndex - 1) To Math.Min(LastIndex, Count) - 1
             sb.Append(",").Append(Item(i).ProductID)
         Next
         Return sb.Append(")").ToString
