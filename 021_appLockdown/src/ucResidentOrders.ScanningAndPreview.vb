@@ -394,7 +394,7 @@ Partial Public Class ucResidentOrders
         UpdateCollectPostingDisplay()
     End Sub
 
-    Private Sub PreorderQty_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PreorderQty_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblPreOrderQty.Click
         Dim mycombo As New Infragistics.Win.UltraWinEditors.UltraComboEditor
         Dim myselection As Object
         Dim sl As SortedList = New SortedList
