@@ -264,9 +264,9 @@ Partial Module modReports
             ResidentList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident, True)
             UnpaidList.CopyInto(InvoiceList.BaseDataset, "InventoryID IN " & ResidentList.BuildEntityIDListString, DataViewRowState.CurrentRows)
 
-            ' Preorder OrderEntityID values are resolved against this Inventory group list, which
+            ' Preorder OrderEntityID values are resolved against this list of residents, which
             ' is also handed to the report as Residents.
-            ResList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory)
+            ResList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident)
 
             Dim ResListNoLocation1 As New ArrayList
             Dim ordersListNoLoc1 As New PreorderList
@@ -330,7 +330,7 @@ Partial Module modReports
             ResidentList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident, True)
             UnpaidList.CopyInto(InvoiceList.BaseDataset, "InventoryID IN " & ResidentList.BuildEntityIDListString, DataViewRowState.CurrentRows)
 
-            ResList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory)
+            ResList.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident)
 
             Dim ResListNoLocation1 As New ArrayList
             Dim ordersListNoLoc1 As New PreorderList
