@@ -180,6 +180,57 @@ Public Class ProductOrderScreenTests
     End Sub
 
     ''' <summary>
+    ''' The resident orders screen's Preorder Quantities, for a Location 1 picked in its dialog whose
+    ''' name has an apostrophe, lists the product a resident housed there preordered, with his quantity.
+    ''' </summary>
+    <Fact>
+    Public Sub PreorderQuantitiesOfALocationWithAnApostropheListTheProductAndItsQuantity()
+        Dim Options As UserOptions = Globals.GlobalSettings.UserOptions
+        Dim SaleEntityID As Long = Options.DefaultSaleEntityID, OnsiteCustomerID As Long = Options.OnsiteCustomerID
+        SetUpCommissary()
+        Globals.GlobalSettings.LoadInventoryLocations()
+        Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 6)
+        Dim Soap As Product = OrderKioskTests.Stocked("SOAP " & Tag, CommissaryCycleTests.FreeCode(1), Globals.GlobalSettings.OnsiteCustomer.GetPricelist, 125)
+        Globals.GlobalSettings.LoadSiteProducts()
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("PQL" & Tag, FinancialEntity.EntityGroupEnum.Resident, 2000)
+        Resident.Location1 = "O'Neil " & Tag
+        Resident.DBUpdate()
+        ' Three soaps preordered as the order kiosk does, naming no customer site.
+        Dim Order As New PreorderList
+        Order.AddPreorder(Soap, Resident, Globals.GlobalSettings.SiteFunds.Find(Options.DefaultSaleEntityID), CStr(Soap.OrderCode), 3, 0L, False,
+                          Resident.GetResidentPrices(Globals.GlobalSettings.OnsiteCustomer), Nothing, Globals.GlobalSettings.InventoryLocations(0).GetInventoryProducts)
+        Order.DBUpdate()
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Try
+            ' Orders › Edit Orders; Preorder Quantities clicked and the location picked in its dialog.
+            Window.OnDialog = Function(f As Form)
+                                  If Not TypeOf f Is frmGetInfo Then Return ReportScreenTests.Record(Seen)(f)
+                                  MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(f, "cmbData").Value = Resident.Location1
+                                  Handle(f, "cmdOK_Click")
+                                  Return True
+                              End Function
+            Window.Watch(Sub()
+                             ScreenEntries.ClickItem(Window.MainForm, MainWindowTests.Find(Of Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar)(Window.MainForm, "UltraExplorerBar1"), "Edit Orders")
+                             GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(MainWindowTests.Find(Of Control)(Window.TopScreen(), "lblPreOrderQty"), {EventArgs.Empty})
+                         End Sub)
+            Dim Top As Control = Window.TopScreen()
+            Assert.True(TypeOf Top Is ucReportViewer, "Preorder Quantities showed " & If(Top Is Nothing, "nothing", Top.GetType.Name) & " " & String.Join("; ", Seen))
+            Dim Lines As String() = MainWindowTests.Find(Of GrapeCity.ActiveReports.Viewer.Win.Viewer)(Top, "Viewer1").Document.Pages.SelectMany(Function(Page) Page.GetText().Split(CChar(vbLf))).ToArray()
+            ' The product's row: its code, its name and the 3 ordered at that location.
+            Assert.True(Lines.Any(Function(l) Text.RegularExpressions.Regex.IsMatch(l, Soap.OrderCode & "\s+SOAP " & Tag & "\s+3\s*$")), String.Join(vbLf, Lines))
+        Finally
+            While Window.MainForm.DisplayStack.IsDisplayActive
+                Window.MainForm.DisplayStack.CloseScreen()
+            End While
+            Window.Close()
+            Options.DefaultSaleEntityID = SaleEntityID
+            Options.OnsiteCustomerID = OnsiteCustomerID
+            Globals.GlobalSettings.LoadCustomerSites()
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' A vendor and a customer site made from the New of their screens: each screen lists its own
     ''' group only, and the site is in the site's customer list that other screens read at once.
     ''' </summary>
