@@ -72,10 +72,16 @@ Public Class rptTransactionsByCategorySummary
             ' The same name can still appear under both categories. Setting Data resets the
             ' enumerator, as ReportStart does again, so Data must be set before the report runs. A
             ' Nothing value throws here.
-            TransactionNames = (From F As TransactionsByCategoryReportData In _Data Where F.ToInmate = TransactionsByCategoryType.ToInmate Select F.TransactionName).Distinct().OrderBy(Function(f) f).ToList()
-            TransactionNamesEnumerator = TransactionNames.GetEnumerator
+            StartNames(TransactionsByCategoryType.ToInmate)
         End Set
     End Property
+    ''' <summary>
+    ''' The names of one category, distinct and sorted, with the enumerator set before the first.
+    ''' </summary>
+    Private Sub StartNames(ByVal Type As TransactionsByCategoryType)
+        TransactionNames = (From F As TransactionsByCategoryReportData In _Data Where F.ToInmate = Type Select F.TransactionName).Distinct().OrderBy(Function(f) f).ToList()
+        TransactionNamesEnumerator = TransactionNames.GetEnumerator
+    End Sub
     Private _GroupCount As Long
     Private _GroupAmount As Long
     Private _Transaction As TransactionsByCategoryReportData
@@ -813,8 +819,7 @@ Public Class rptTransactionsByCategorySummary
         Category = TransactionsByCategoryType.ToInmate
         _GroupFooterRan = False
         If _Data IsNot Nothing Then
-            TransactionNames = (From F As TransactionsByCategoryReportData In _Data Where F.ToInmate = TransactionsByCategoryType.ToInmate Select F.TransactionName).Distinct().OrderBy(Function(f) f).ToList()
-            TransactionNamesEnumerator = TransactionNames.GetEnumerator
+            StartNames(TransactionsByCategoryType.ToInmate)
         End If
 
         modReports.FormatHeader(ReportHeader)
@@ -917,8 +922,7 @@ Public Class rptTransactionsByCategorySummary
             If (Category = TransactionsByCategoryType.ToInmate) Then
                 Me.Fields("Recieved").Value = "From"
                 Category = TransactionsByCategoryType.FromInmate
-                TransactionNames = (From F As TransactionsByCategoryReportData In _Data Where F.ToInmate = TransactionsByCategoryType.FromInmate Select F.TransactionName).Distinct().OrderBy(Function(f) f).ToList()
-                TransactionNamesEnumerator = TransactionNames.GetEnumerator()
+                StartNames(TransactionsByCategoryType.FromInmate)
                 If TransactionNamesEnumerator.MoveNext Then
                     _CurrentGroup = TransactionNamesEnumerator.Current
                     eArgs.EOF = False
