@@ -69,8 +69,8 @@ Public Class ucAllRepeatBillsSummary
             _Accts.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, ID, 0, 0)
             If _Accts.Count > 0 Then
                 Acct = _Accts.Item(0)
+                e.Row.Cells("Fund").Value = Acct.Name
             End If
-            e.Row.Cells("Fund").Value = Acct.Name
 
             'Convert amount from cents to dollars
             Dim Amount As Decimal
@@ -90,9 +90,8 @@ Public Class ucAllRepeatBillsSummary
                 Dim u As User
                 If _Users.Count > 0 Then
                     u = _Users.Item(0)
+                    e.Row.Cells("AvailableTo").Value = u.UserName
                 End If
-
-                e.Row.Cells("AvailableTo").Value = u.UserName
             End If
         End If
     End Sub
@@ -108,7 +107,7 @@ Public Class ucAllRepeatBillsSummary
     Private Sub gridRepeatBills_BeforeEnterEditMode(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles gridRepeatBills.BeforeEnterEditMode
         ' Keep the value from before the edit so it can be compared with or restored after the
         ' edit.
-        origCellVal = gridRepeatBills.ActiveCell.Value
+        Decimal.TryParse(Convert.ToString(gridRepeatBills.ActiveCell.Value), origCellVal)
     End Sub
 
     Private Sub gridRepeatBills_BeforeExitEditMode(sender As Object, e As EventArgs) Handles gridRepeatBills.BeforeExitEditMode
@@ -140,6 +139,7 @@ Public Class ucAllRepeatBillsSummary
             End If
         Else
             gridRepeatBills.ActiveCell.Value = origCellVal
+            newCellVal = origCellVal
         End If
     End Sub
 
