@@ -73,6 +73,7 @@ Public Class ucBillGroup
             gridResidents.Refresh()
         Else
             gridResidents.Visible = False
+            gridResidents.EndUpdate()
         End If
 
         ' The last row is selected and scrolled into view, so a just-added resident is visible.
