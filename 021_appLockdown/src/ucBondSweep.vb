@@ -147,11 +147,11 @@ Public Class ucBondSweep
                     Funds.DBFind(True, libLockdown.FinancialEntityList.DBFindEnum.EntityID, row.Cells("EntityID").Value)
                     BondFund = Funds(0)
                     BondBalance = _dctBalances(CLng(row.Cells("EntityID").Value))
-                    ' Exit Sub stops the whole sweep at this fund. Checks already written for
-                    ' earlier funds stay committed, and nothing is printed.
+                    ' Exit For stops the whole sweep at this fund. Checks already written for
+                    ' earlier funds stay committed and are still printed below.
                     If BondBalance > BondFund.GetPrimaryAccountBalance(_CashDrawer.BankAccountID) Then
                         MsgBox(String.Concat(BondFund.DisplayName, " does not have enough funds to complete this transaction."), MsgBoxStyle.Exclamation, "Insufficient Funds")
-                        Exit Sub
+                        Exit For
                     End If
 
                     If BondFund.IndividualBondSweepChecks Then
@@ -240,6 +240,7 @@ Public Class ucBondSweep
         Dim strPayComment As String, strPayAddress As String, strPayCity As String, strPayState As String, strPayZip As String , strPayCtryId As String
         Dim ContactList As libLockdown.ContactList, CurrentContact As libLockdown.Contact
         Dim CheckAgencyDetails As Boolean
+        Dim FundChecks As New ArrayList, FirstCheckNumber As Integer = CheckNumber
 
         Try
             libLockdown.Globals.GlobalSettings.Database.JoinTransaction()
@@ -300,7 +301,7 @@ Public Class ucBondSweep
                     TD.DBUpdate(Nothing)
 
                     If intTransID > 0 Then
-                        Me._ChecksPrinted.Add(intTransID)
+                        FundChecks.Add(intTransID)
                         ' The next number is re-read from the stored last number after each check,
                         ' rather than incremented here.
                         CheckNumber = libLockdown.Globals.GlobalSettings.UserOptions.CheckNumberLast(_CashDrawer.BankAccountID) + 1
@@ -316,8 +317,10 @@ Public Class ucBondSweep
             End If
 
             libLockdown.Globals.GlobalSettings.Database.CommitTransaction()
+            Me._ChecksPrinted.AddRange(FundChecks)
         Catch ex As Exception
             libLockdown.Globals.GlobalSettings.Database.RollbackTransaction()
+            CheckNumber = FirstCheckNumber
             MessageBox.Show("The disbursement failed for " & Fund.Name & ". Try again after the sweep is complete." & System.Environment.NewLine & ex.Message, "Lockdown")
         End Try
 
@@ -386,17 +389,17 @@ Public Class ucBondSweep
                 TD.DBUpdate(Nothing)
             Next Bond
             libLockdown.Globals.GlobalSettings.Database.CommitTransaction()
+
+            ' A check ID is queued for printing only when it is positive and committed, and the
+            ' next number comes from the stored last number.
+            If intTransID > 0 Then
+                Me._ChecksPrinted.Add(intTransID)
+                CheckNumber = libLockdown.Globals.GlobalSettings.UserOptions.CheckNumberLast(_CashDrawer.BankAccountID) + 1
+            End If
         Catch ex As Exception
             libLockdown.Globals.GlobalSettings.Database.RollbackTransaction()
             MessageBox.Show("The disbursement failed for " & Fund.Name & ". Try again after the sweep is complete." & System.Environment.NewLine & ex.Message, "Lockdown")
         End Try
-
-        ' A check ID is queued for printing only when it is positive, and the next number comes
-        ' from the stored last number.
-        If intTransID > 0 Then
-            Me._ChecksPrinted.Add(intTransID)
-            CheckNumber = libLockdown.Globals.GlobalSettings.UserOptions.CheckNumberLast(_CashDrawer.BankAccountID) + 1
-        End If
 
         Return CheckNumber
     End Function
