@@ -121,7 +121,7 @@ Partial Public Class ucCCAdd
     End Sub
     Private Sub nmAmount_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles nmAmount.Leave
         Try
-            If Me.nmAmount.Value < 0 Then
+            If Me.nmAmount.Value <= 0 Then
                 EPError.SetError(Me.nmAmount, "An amount must be entered.")
             Else
                 EPError.SetError(Me.nmAmount, "")
@@ -146,7 +146,7 @@ Partial Public Class ucCCAdd
     End Sub
     Private Sub txtComment_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles txtComment.Leave
         Try
-            If Me.txtComment.Text.Trim.Length < 1 Then
+            If Me.txtComment.Text.Trim.Length < 1 AndAlso GlobalSettings.UserOptions.TransAddCCCommentRequired Then
                 EPError.SetError(Me.txtComment, "A comment must be entered.")
             Else
                 EPError.SetError(Me.txtComment, "")
