@@ -298,7 +298,7 @@ Public Class ucCheckDesigner
         rc.Transactions = tl
         rc.IsTestPrint = True
 
-        ShowReport(ViewPrintEnum.View, rc, "", 1)
+        ShowReport(Destination, rc, "", 1)
 
     End Sub
 
