@@ -60,7 +60,7 @@ Partial Public Class ucCheckRegister
     End Sub
 
     Private Sub picViewTriangle_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picViewTriangle.MouseDown
-        lblView.ContextMenu.Show(lblView, New System.Drawing.Point(e.X, e.Y))
+        lblView.ContextMenu.Show(picViewTriangle, New System.Drawing.Point(e.X, e.Y))
     End Sub
 
     Private Sub mnuMyTransactions_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuMyTransactions.Click
