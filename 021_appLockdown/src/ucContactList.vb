@@ -211,6 +211,7 @@ Public Class ucContactList
                 frmContact.Contact = Contact
                 frmContact.IsNewEntity = _IsNewEntity
                 frmContact.ShowDialog()
+                frmContact.Dispose()
 
             Case ContactMode.Bonding
 
@@ -219,6 +220,7 @@ Public Class ucContactList
                 frmContact.IsNewEntity = _IsNewEntity
                 frmContact.Mode = frmBondContactEdit.EntryMode.Bonding
                 frmContact.ShowDialog()
+                frmContact.Dispose()
 
             Case ContactMode.Resident
 
@@ -229,6 +231,7 @@ Public Class ucContactList
                 frmContact.TopMost = True
                 frmContact.Mode = frmShortContactEdit.EntryMode.Resident
                 frmContact.ShowDialog()
+                frmContact.Dispose()
 
         End Select
 
