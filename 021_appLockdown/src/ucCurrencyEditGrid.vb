@@ -106,7 +106,7 @@ Public Class ucCurrencyEditGrid
                     sNew = sFirst & e.KeyChar & sLast
                 Else
                     'No text is selected; the new character is inserted at the cursor
-                    If Text.Length > 0 Then sNew = Mid(Text, 1, SelectionStart) & e.KeyChar & Mid(Text, SelectionStart + 1) Else sNew = ""
+                    If Text.Length > 0 Then sNew = Mid(Text, 1, SelectionStart) & e.KeyChar & Mid(Text, SelectionStart + 1) Else sNew = e.KeyChar.ToString
                 End If
 
                 'If sNew is not a valid currency format, beep
@@ -140,15 +140,15 @@ Public Class ucCurrencyEditGrid
             If Math.Abs(_iValue) >= 100 Then
                 sText &= Mid(sTemp, 1, sTemp.Length - 2) & "." & Mid(sTemp, sTemp.Length - 1, sTemp.Length)
             ElseIf Math.Abs(_iValue) >= 10 Then
-                sText &= "." & _iValue.ToString
+                sText &= If(_iValue < 0, "-", "") & "." & Math.Abs(_iValue).ToString
             Else
-                sText &= ".0" & _iValue.ToString
+                sText &= If(_iValue < 0, "-", "") & ".0" & Math.Abs(_iValue).ToString
             End If
 
             Text = sText
 
             'Select all the text in the editbox
-            Me.Select(1, Text.Length)
+            Me.Select(0, Text.Length)
         Catch ex As Exception
 
         End Try
