@@ -192,9 +192,9 @@ Public Class ucDebitCardRelease
 
             If e.KeyChar = ControlChars.Cr Then
                 If GlobalSettings.UserOptions.DebitCardBarcodeScanner Then
-                    ' When the manual box is shown, it is read instead of txtSwipe. Dashes and
+                    ' The box that received Enter is read. Dashes and
                     ' spaces are removed before the lookup and the duplicate checks.
-                    If txtManualEnter.Visible Then
+                    If sender Is txtManualEnter Then
                         _CardNumber = txtManualEnter.Text.Replace("-", "").Replace(" ", "").Trim
                     Else
                         _CardNumber = txtSwipe.Text.Replace("-", "").Replace(" ", "").Trim
@@ -211,7 +211,9 @@ Public Class ucDebitCardRelease
 
                 Else
                     If (Not GlobalSettings.UserOptions.CreditCardReaderIsEncrypted()) Then
-                        ParseSwipe(txtSwipe.Text, LastName, FirstName, _CardNumber, ExpirationDate, ExpMonth, ExpYear, Track1, Track2)
+                        If Not ParseSwipe(txtSwipe.Text, LastName, FirstName, _CardNumber, ExpirationDate, ExpMonth, ExpYear, Track1, Track2) Then
+                            _CardNumber = ""
+                        End If
                     Else
                         ' This path does not set _CardNumber; duplicates are detected by ksn
                         ' instead.
@@ -226,7 +228,7 @@ Public Class ucDebitCardRelease
                         ' A card counts as new when it has a non-empty number not yet loaded, or
                         ' when the encrypted reader yields a ksn not yet in KSNHash.
                         If (_CardNumber.Trim.Length > 0 AndAlso Not _CardNumbers.Contains(_CardNumber)) _
-                            OrElse (GlobalSettings.UserOptions.CreditCardReaderIsEncrypted AndAlso Not KSNHash.Contains(ksn)) _
+                            OrElse (GlobalSettings.UserOptions.CreditCardReaderIsEncrypted AndAlso Not KSNHashContains(ksn)) _
                             Then
                             ' A new card is rejected only outside demo mode. With the barcode
                             ' scanner, AccountInquiry is skipped and the card is rejected unless
@@ -310,7 +312,7 @@ Public Class ucDebitCardRelease
                                 ' already seen).
                                 If _CardNumbers.Contains(_CardNumber) _
                                         AndAlso (Not GlobalSettings.UserOptions.CreditCardReaderIsEncrypted) _
-                                        OrElse GlobalSettings.UserOptions.CreditCardReaderIsEncrypted AndAlso KSNHash.Contains(ksn) Then
+                                        OrElse GlobalSettings.UserOptions.CreditCardReaderIsEncrypted AndAlso KSNHashContains(ksn) Then
                                     txtCardDataLoaded.Text = "Duplicate Card.  Please " & _Method & " " & CardsNeeded & " more cards."
                                     txtCardDataLoaded.Visible = True
                                     txtSwipe.Focus()
@@ -390,6 +392,18 @@ Public Class ucDebitCardRelease
         ' Outside the Try, so a line feed is swallowed even after an error.
         If e.KeyChar = ControlChars.Lf Then e.Handled = True
     End Sub
+
+    ''' <summary>
+    ''' True when KSNHash already has a key with the same bytes as ksn.
+    ''' </summary>
+    Private Function KSNHashContains(ByVal ksn As Byte()) As Boolean
+        If ksn Is Nothing Then Throw New ArgumentNullException(NameOf(ksn))
+        For Each key As Object In KSNHash.Keys
+            Dim keyBytes As Byte() = TryCast(key, Byte())
+            If keyBytes IsNot Nothing AndAlso keyBytes.SequenceEqual(ksn) Then Return True
+        Next
+        Return False
+    End Function
 
     ''' <summary>
     ''' Fills the ByRef fields from raw swipe text. Returns False for input of 10 characters or
@@ -510,7 +524,7 @@ Public Class ucDebitCardRelease
     End Function
 
     ''' <summary>
-    ''' Once shown, the manual box stays visible, so later Enter presses read it instead of
+    ''' Once shown, the manual box stays visible; Enter pressed in it reads it instead of
     ''' txtSwipe.
     ''' </summary>
     Private Sub lnkManuallyEnterProxyName_Click(sender As Object, e As EventArgs) Handles lnkManuallyEnterProxyName.Click
