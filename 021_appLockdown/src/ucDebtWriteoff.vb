@@ -122,7 +122,19 @@ Public Class ucDebtWriteoff
             End If
 
         Catch ex As Exception
-
+            txtReceiptBack.Visible = False
+            lblReceiptLabel.Visible = False
+            lblReceiptNumber.Visible = False
+            txtOrigNotes.Visible = False
+            lblUserLabel.Visible = False
+            lblUserName.Visible = False
+            lblCheckLabel.Visible = False
+            lblCheckNumber.Visible = False
+            lblPaidByLabel.Visible = False
+            lblPaidBy.Visible = False
+            lblPaidToLabel.Visible = False
+            lblPaidTo.Visible = False
+            lblCommentLabel.Visible = False
         End Try
     End Sub
 
