@@ -152,7 +152,7 @@ Public Class ucDecimalEdit
             Dim savedV As String = CStr(Me._iValue)
 
             If Me._iValue <> 0 Then
-                MyBase.Select(1, MyBase.Text.Length)
+                MyBase.Select(0, MyBase.Text.Length)
             Else
                 ' A zero value is cleared on entry so typing starts on an empty box.
                 MyBase.Text = ""
