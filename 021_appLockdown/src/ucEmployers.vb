@@ -62,6 +62,7 @@ Public Class ucEmployers
         Dim EdEmployer As New frmEmployerEdit
         EdEmployer.Customer = New libLockdown.FinancialEntity()
         EdEmployer.ShowDialog()
+        EdEmployer.Dispose()
         ' Reloads after the modal dialog closes, whether or not anything was saved.
         LoadEmployers()
 
@@ -81,6 +82,7 @@ Public Class ucEmployers
             ' employer from _Employers.
             OESes.Customer = _Employers.Find(CLng(gridEmployers.Selected.Rows(0).Cells("EntityID").Text))
             OESes.ShowDialog()
+            OESes.Dispose()
             LoadEmployers()
         End If
     End Sub
