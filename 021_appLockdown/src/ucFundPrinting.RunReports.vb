@@ -408,9 +408,10 @@ Partial Public Class ucFundPrinting
     End Sub
     Private Sub cmdMultiReport_Click(sender As Object, e As System.EventArgs) Handles cmdMultiReport.Click
         If sender.enabled Then
-            Dim myForm As New frmMultiFundReport
-            myForm.BankAccounts = _BankAccounts
-            myForm.ShowDialog()
+            Using myForm As New frmMultiFundReport
+                myForm.BankAccounts = _BankAccounts
+                myForm.ShowDialog()
+            End Using
         Else
             Exit Sub
         End If
