@@ -298,7 +298,7 @@ Public Class ucINVAdjustmentEdit
                             CsCount = CLng(e.Cell.Row.Cells("CaseQty").Value) * CLng(e.Cell.Row.Cells("CaseAdjustQty").Value)
                         End If
 
-                        If ReasonType = Transaction.InventoryAdjustType.iatIncBeg Then
+                        If ReasonType <> Transaction.InventoryAdjustType.InventoryCount Then
                             e.Cell.Row.Cells("QtyAdjust").Value = CsCount + PcCount
                             QtyChange = True
                         Else
@@ -323,6 +323,8 @@ Public Class ucINVAdjustmentEdit
                 End If
 
             Catch ex As Exception
+                Beep()
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation)
             End Try
             _AutoUpdateInProgress = False
             If gridDetails.ActiveCell IsNot Nothing Then gridDetails.ActiveCell.Row.Refresh(RefreshRow.RefreshDisplay)
@@ -369,6 +371,7 @@ Public Class ucINVAdjustmentEdit
         End If
 
         ' load in Details
+        Try
         For Each Row In gridDetails.Rows
             If IsNumeric(Row.Cells("QtyAdjust").Value) Then
                 Kit = Nothing
@@ -420,6 +423,10 @@ Public Class ucINVAdjustmentEdit
             End If
 NextIteration:
         Next
+        Catch exLoad As Exception
+            MsgBox(exLoad.Message, MsgBoxStyle.Exclamation)
+            Exit Sub
+        End Try
 
         Try
             ' write out Details
