@@ -767,7 +767,7 @@ Public Class ucINVCustomerPeriodPrinting
     Private Sub chkSelectAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSelectAll.Click
         Dim ls As Integer
         For ls = 0 To clbCustomers.Items.Count - 1
-            clbCustomers.SetItemChecked(ls, Not chkSelectAll.Checked)
+            clbCustomers.SetItemChecked(ls, chkSelectAll.Checked)
         Next
     End Sub
 
