@@ -176,6 +176,10 @@ Public Class ucINVCustomers
             Dim cl As New FinancialEntityList
             cl.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, gridCustomers.Selected.Rows(0).Cells("EntityID").Value)
 
+            If cl.Count = 0 Then
+                MessageBox.Show("Could not find customer in the database", "Lockdown", MessageBoxButtons.OK)
+                Exit Sub
+            End If
             Dim p As PriceList = cl(0).GetPricelist
             If p Is Nothing = False Then
                 Dim rMenu As New rptOrderMenu(0)
