@@ -66,6 +66,7 @@ Public Class ucINVInventories
         ' The dialog is modal, so the reload runs after it closes, whether or not anything was
         ' saved.
         frm.ShowDialog()
+        frm.Dispose()
         'Reload the Inventories
         LoadInventories()
     End Sub
@@ -74,6 +75,7 @@ Public Class ucINVInventories
         Dim frm As New frmINVInventoryEdit
         frm.Inventory = New FinancialEntity()
         frm.ShowDialog()
+        frm.Dispose()
         LoadInventories()
     End Sub
 
@@ -82,6 +84,7 @@ Public Class ucINVInventories
             Dim FrmInventoryEdit As New frmINVInventoryEdit
             FrmInventoryEdit.Inventory = Inventories.Find(CLng(gridInventories.Selected.Rows(0).Cells("EntityID").Text))
             FrmInventoryEdit.ShowDialog()
+            FrmInventoryEdit.Dispose()
             LoadInventories()
         End If
     End Sub
