@@ -94,7 +94,7 @@ Public Class ucINVInvoicePrinting
             ' _StartDate.._EndDate.
             If (oInvoice.DatePosted >= _StartDate And oInvoice.DatePosted <= _EndDate) Or oInvoice.TransactionID = _InvoiceID Then
                 ' A filter ID below 1 means all customers.
-                If _CustomerFilterID < 1 Or _CustomerFilterID = oCustomer.EntityID Then
+                If _CustomerFilterID < 1 OrElse (oCustomer IsNot Nothing AndAlso _CustomerFilterID = oCustomer.EntityID) Then
                     ' The prefix marks collect invoices with "*" and vending invoices with "~".
                     ' Collect wins when both are set.
                     If oInvoice.Detail.IsCollect Then
@@ -105,7 +105,7 @@ Public Class ucINVInvoicePrinting
                         Whatsnew = String.Empty
                     End If
                     Item = New Infragistics.Win.ValueListItem
-                    Item.DisplayText = Whatsnew & oInvoice.DatePosted.ToShortDateString & "  " & oCustomer.DisplayName & "  " & oInvoice.DisplayClrAmount & "  " & "REF:" & oInvoice.CustomerInvoiceReference & " " & IIf(oInvoice.IsVoided, "VOID", "")
+                    Item.DisplayText = Whatsnew & oInvoice.DatePosted.ToShortDateString & "  " & If(oCustomer Is Nothing, "", oCustomer.DisplayName) & "  " & oInvoice.DisplayClrAmount & "  " & "REF:" & oInvoice.CustomerInvoiceReference & " " & IIf(oInvoice.IsVoided, "VOID", "")
                     Item.DataValue = oInvoice.TransactionID
                     Me.cmbInvoices.Items.Add(Item)
                     If oInvoice.TransactionID = _InvoiceID Then
@@ -118,7 +118,7 @@ Public Class ucINVInvoicePrinting
 
         ' When no entry matched _InvoiceID, the first entry, the newest by transaction ID, is
         ' selected.
-        If _Invoices.Count > 0 And cmbInvoices.SelectedIndex < 0 Then
+        If Me.cmbInvoices.Items.Count > 0 AndAlso cmbInvoices.SelectedIndex < 0 Then
             Me.cmbInvoices.SelectedIndex = 0
         End If
         ' This applies the selected invoice's customer report defaults.
