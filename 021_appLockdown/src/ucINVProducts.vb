@@ -180,9 +180,10 @@ Public Class ucINVProducts
     End Sub
 
     Private Sub cmdHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHelp.Click
-        Dim Proc As New Process
-        Proc.StartInfo.FileName = "http://www.producthelp.example/help/InventoryCreate.html"
-        Proc.Start()
+        Using Proc As New Process
+            Proc.StartInfo.FileName = "http://www.producthelp.example/help/InventoryCreate.html"
+            Proc.Start()
+        End Using
     End Sub
 
     ''' <summary>
