@@ -264,8 +264,9 @@ Public Class ucINVSalesPrinting
 
                     _Customers.CopyInto(CustomerList.BaseDataset, "EntityID = " & CustomerExpense.EntityID, DataViewRowState.CurrentRows)
 
-                    bMultipleCustomers = True
+                    bMultipleCustomers = False
                 Else
+                    bMultipleCustomers = True
                     ' "All Customers" copies every row of _Customers, so inactive customers are
                     ' included here even though the combo hides them.
                     For Each CustomerExpense In _Customers
@@ -547,12 +548,12 @@ Public Class ucINVSalesPrinting
     End Sub
 
     ''' <summary>
-    ''' Each item is set to the opposite of chkSelectAll.Checked as read when Click is raised.
+    ''' Each item is set to chkSelectAll.Checked, which has already toggled when Click is raised.
     ''' </summary>
     Private Sub chkSelectAll_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkSelectAll.Click
 
         For c = 0 To clbCustomers.Items.Count - 1
-            clbCustomers.SetItemChecked(c, Not chkSelectAll.Checked)
+            clbCustomers.SetItemChecked(c, chkSelectAll.Checked)
         Next
 
     End Sub
