@@ -15,6 +15,7 @@ Public Class ucINVVendorProducts
     ''' </summary>
     Dim GridDoubleClickFlag As Boolean
     Dim _ShowInactive As Boolean
+    Dim _MissingProductClosing As Boolean
 
     Private Sub gridVendorProducts_MouseEnterElement(ByVal sender As Object, ByVal e As Infragistics.Win.UIElementEventArgs) Handles gridVendorProducts.MouseEnterElement
         If TypeOf e.Element Is Infragistics.Win.UltraWinGrid.HeaderUIElement Or _
@@ -181,6 +182,7 @@ Public Class ucINVVendorProducts
     Private Sub gridVendorProducts_InitializeRow(sender As Object, e As InitializeRowEventArgs) Handles gridVendorProducts.InitializeRow
         ' Rows with a non-numeric ProductID keep an empty product name and code.
         If IsNumeric(e.Row.Cells("ProductID").Value) = False Then Exit Sub
+        If _MissingProductClosing Then Exit Sub
 
         Dim product As Product = _Products.Find(ProductList.FindEnum.ByProductID, e.Row.Cells("ProductID").Value)
         If product Is Nothing Then
@@ -191,6 +193,7 @@ Public Class ucINVVendorProducts
             product = _Products.Find(ProductList.FindEnum.ByProductID, e.Row.Cells("ProductID").Value)
             ' If the product is still missing after a fresh load, the screen closes.
             If product Is Nothing Then
+                _MissingProductClosing = True
                 MsgBox("A referenced product cannot be found.", MsgBoxStyle.Critical)
                 CType(Me.ParentForm, Form1).DisplayStack.CloseScreen(Me, False)
             End If
