@@ -49,6 +49,10 @@ Partial Public Class ucInmate
                             ' give a bill of 65 and two extra lines under "DAMAGED PROPERTY".
                             UtBillAmount += InmateProperty.OriginalValue
                             Dim pg As libLockdown.PropertyGroup = _PropertyGroupList.Find(InmateProperty.PropertyGroupID)
+                            If pg Is Nothing Then
+                                MessageBox.Show("Missing Property Group", "ERROR")
+                                Exit Sub
+                            End If
                             UtBillDescription &= vbCrLf & pg.GroupName.Trim & " : " & InmateProperty.ItemDescription.Trim & " : " & MoneyFormat(InmateProperty.OriginalValue)
                         Else
                             MessageBox.Show(ErrString, "Retire Property")
@@ -146,14 +150,15 @@ Partial Public Class ucInmate
                 If EntityList.Count = 1 Then
                     Inventory = EntityList.Item(0)
                 Else
-                    Dim frmPick As New frmPickInventory
-                    frmPick.lblPrompt.Text = "Which Inventory will the property will be returned to?"
-                    frmPick.ShowDialog()
-                    If frmPick.DialogResult = Windows.Forms.DialogResult.OK Then
-                        Inventory = frmPick.SelectedInventoryLocation
-                    Else
-                        Exit Sub
-                    End If
+                    Using frmPick As New frmPickInventory
+                        frmPick.lblPrompt.Text = "Which Inventory will the property will be returned to?"
+                        frmPick.ShowDialog()
+                        If frmPick.DialogResult = Windows.Forms.DialogResult.OK Then
+                            Inventory = frmPick.SelectedInventoryLocation
+                        Else
+                            Exit Sub
+                        End If
+                    End Using
                 End If
 
                 Dim InmatePropertyList As libLockdown.ResidentPropertyList = New libLockdown.ResidentPropertyList
