@@ -141,7 +141,7 @@ Partial Public Class ucInmate
                         oContact.DBUpdate(Nothing)
                     End If
                 Catch ex As Exception
-
+                    Throw
                 End Try
             End If
         Catch ex As Exception
