@@ -91,9 +91,9 @@ Partial Public Class ucInmate
             ' VB's And does not short-circuit, so both sides are always evaluated. When nmID is
             ' zero or less, the error is cleared even if the name is empty.
             If txtFirstName.Text = "" And nmID.Value > 0 Then
-                EPError.SetError(txtSurname, "First name must be filled in.")
+                EPError.SetError(txtFirstName, "First name must be filled in.")
             Else
-                EPError.SetError(txtSurname, "")
+                EPError.SetError(txtFirstName, "")
             End If
         Catch
         End Try
