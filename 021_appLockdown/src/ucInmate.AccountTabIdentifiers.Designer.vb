@@ -455,7 +455,7 @@ Partial Class ucInmate
         Appearance35.BorderColor = System.Drawing.Color.FromArgb(CType(CType(127, Byte), Integer), CType(CType(157, Byte), Integer), CType(CType(185, Byte), Integer))
         Me.txtSocialSecurity.Appearance = Appearance35
         Me.txtSocialSecurity.BorderStyle = Infragistics.Win.UIElementBorderStyle.Solid
-        Me.txtSocialSecurity.EditAs = Infragistics.Win.UltraWinMaskedEdit.EditAsType.[Date]
+        Me.txtSocialSecurity.EditAs = Infragistics.Win.UltraWinMaskedEdit.EditAsType.UseSpecifiedMask
         Me.txtSocialSecurity.InputMask = "###-##-####"
         Me.txtSocialSecurity.Location = New System.Drawing.Point(128, 192)
         Me.txtSocialSecurity.Name = "txtSocialSecurity"
