@@ -619,10 +619,9 @@ Partial Public Class ucInmate
     ''' <remarks></remarks>
     Private Sub UcAccountFind1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles UcAccountFind1.Leave
         Try
-            ' And evaluates all three operands, so Inmate.IsSSNValid is read even when text is
-            ' present. If that read throws, the catch also skips LabelUnFocus and hiding the
-            ' duplicate list.
-            If Me.UcAccountFind1.Text = "" And _AddInmateMode = False And Inmate.IsSSNValid = False Then
+            ' AndAlso stops at the first False operand, so Inmate.IsSSNValid is read only when the
+            ' text is empty and no add is in progress. With no resident loaded the ID is required.
+            If Me.UcAccountFind1.Text = "" AndAlso _AddInmateMode = False AndAlso (Inmate Is Nothing OrElse Inmate.IsSSNValid = False) Then
                 Me.EPError.SetIconAlignment(Me.UcAccountFind1, System.Windows.Forms.ErrorIconAlignment.MiddleLeft)
                 Me.EPError.SetError(Me.UcAccountFind1, "ID is required.")
             Else
