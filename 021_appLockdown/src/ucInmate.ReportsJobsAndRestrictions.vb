@@ -147,9 +147,9 @@ Partial Public Class ucInmate
         If chkReturnedProperty.Checked = True Then RunReturnedPropertyReport(Destination, _Inmate, , StartDate, EndDate)
         If chkRetiredProperty.Checked = True Then RunRetiredPropertyReport(Destination, _Inmate, , StartDate, EndDate)
         If chkPropertyIntake.Checked = True Then RunReceivedPropertyReport(Destination, _Inmate, , StartDate, EndDate, , False)
-        ' The work sign-out report gets the raw start picker value, which is not moved to midnight
-        ' like StartDate.
-        If chkWorkSignOuts.Checked = True Then RunSingleWorkSignoutReport(Destination, _Inmate, dtStartDate.Value, MaxDayDate(dtEndDate.Value))
+        ' The work sign-out report gets StartDate, which is moved to midnight like the other
+        ' reports.
+        If chkWorkSignOuts.Checked = True Then RunSingleWorkSignoutReport(Destination, _Inmate, StartDate, MaxDayDate(dtEndDate.Value))
         If chkDebitCardReleases.Checked = True Then DebitCardReleaseReport(Destination, StartDate, EndDate, _Inmate)
         If chkPinHistory.Checked = True Then RunPinHistoryReport(Destination, _Inmate, StartDate, EndDate)
 
