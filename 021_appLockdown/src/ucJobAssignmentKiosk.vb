@@ -52,9 +52,9 @@ Public Class ucJobAssignmentKiosk
     Private Sub ucJobAssignmentKiosk_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         'Load necessary data and start maintenance thread
         _Jobs.DBFind(True, ResidentWorkerJobList.DBFindEnum.AllByFacility, GlobalSettings.CurrentFacility.FacilityID, 0)
-        ' Pay grades are limited to the jobs just loaded, so the jobs must be loaded first. These
-        ' caches are not reloaded afterwards; items missing from them are looked up in the
-        ' database by the scan handler.
+        ' Pay grades are limited to the jobs just loaded, so the jobs must be loaded first. Items
+        ' missing from these caches are looked up in the database by the scan handler, which
+        ' then adds them to the caches.
         _JobPayGrades.DBFind(True, JobPayGradesList.DBFindEnum.JobIDListActive, _Jobs.BuildJobIDListString)
         _Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident, Nothing, False)
         _timMaintenance = New Timer
@@ -153,13 +153,6 @@ Public Class ucJobAssignmentKiosk
         Dim Resident As FinancialEntity = _Residents.Find(Assignment.EntityID)
 
         Dim ShouldDisplay As Boolean = True
-        ' Only the first row bound for a resident is shown. The resident is recorded before the
-        ' job filter below, so a hidden first row also hides that resident's later rows.
-        If _ProcessedResidents.Contains(Resident.EntityID) = False Then
-            _ProcessedResidents.Add(Resident.EntityID)
-        Else
-            ShouldDisplay = False
-        End If
 
         ' With no mode chosen nothing is shown. In checkout mode the job and pay grade are
         ' Nothing, so rows from every job pass.
@@ -169,6 +162,15 @@ Public Class ucJobAssignmentKiosk
             ShouldDisplay = False
         ElseIf IsNothing(_CurrentPaygrade) = False AndAlso Paygrade.PayGradeID <> _CurrentPaygrade.PayGradeID Then
             ShouldDisplay = False
+        End If
+
+        ' Only the first row that passes the filter above is shown for a resident.
+        If ShouldDisplay = True Then
+            If _ProcessedResidents.Contains(Resident.EntityID) = False Then
+                _ProcessedResidents.Add(Resident.EntityID)
+            Else
+                ShouldDisplay = False
+            End If
         End If
 
         If ShouldDisplay = True Then
@@ -295,6 +297,8 @@ Public Class ucJobAssignmentKiosk
                             ' check.
                             If PayGrades.Count > 0 AndAlso PayGrades(0).IsActive Then
                                 NewPaygrade = PayGrades(0)
+                                'Add it to the cache so the grid can show its rows.
+                                _JobPayGrades.DBFind(False, JobPayGradesList.DBFindEnum.PayGradeId, NewPaygradeID)
 
                             Else
                                 Throw New Exception("The scanned job is invalid.")
@@ -312,6 +316,8 @@ Public Class ucJobAssignmentKiosk
                             If Jobs.Count > 0 AndAlso Jobs(0).IsActive Then
                                 'A job that is active is found.
                                 NewJob = Jobs(0)
+                                'Add it to the cache so the grid can show its rows.
+                                _Jobs.DBFind(False, ResidentWorkerJobList.DBFindEnum.ByJobID, NewPaygrade.JobID, Nothing)
 
                             Else
                                 'A job that is active is not found.
@@ -350,6 +356,8 @@ Public Class ucJobAssignmentKiosk
                             If FEList.Count > 0 AndAlso FEList(0).IsActive Then
                                 'Resident was not cached but was located on the DB
                                 Resident = FEList(0)
+                                'Refresh the cache so the grid can show the resident.
+                                _Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident, Nothing, False)
                             Else
                                 'Resident is not found in the list of residents, or the resident is not active right now
                                 Throw New Exception("Could not locate the resident.")
@@ -469,9 +477,8 @@ Public Class ucJobAssignmentKiosk
             'Resident is not assigned to a resident job - get the JobAssignment and add it to the grid
             Dim Assignment As New JobAssignment
             Assignment.EntityID = Resident.EntityID
-            ' In check-in mode the mode ID is the pay grade ID, which is why it is used as the key
-            ' here; only the pay grades cached at load are searched.
-            Dim Paygrade As JobPayGrade = _JobPayGrades.Find(_CurrentModeID)
+            ' In check-in mode the mode ID is the pay grade ID of the selected pay grade.
+            Dim Paygrade As JobPayGrade = _CurrentPaygrade
             Assignment.JobPayGradeID = Paygrade.PayGradeID
             Assignment.JobID = Paygrade.JobID
 
