@@ -197,6 +197,7 @@ Public Class ucKioskOrders
             ResetForm()
             Dim tFormSwitch As New TFGlobals
             TFGlobals.MainKioskForm.DisplayStack.CloseScreen(Me, False)
+            Exit Sub
         End If
         Try
             ' Select a "current" payment entity based on the site settings
