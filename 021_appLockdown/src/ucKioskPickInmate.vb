@@ -22,6 +22,7 @@ Public Class ucKioskPickInmate
         cmdChangePassword.Visible = False
         CmdCancel.Visible = False
         SetPasswordCreatePanel()
+        lblTypeInstruct.Text = "Type your ID and touch Enter."
     End Sub
 
     Private Sub SetPasswordCreatePanel()
