@@ -192,7 +192,7 @@ Partial Public Class ucMainStatus
             lblCloseInvoices.Visible = False
             linkCloseInvoices.Visible = False
 
-            ' This Catch swallows every exception from the sales, backup and kiosk steps,
+            ' This Catch logs and contains every exception from the sales, backup and kiosk steps,
             ' SqlException included. The outer handler only sees errors from the cash drawer and
             ' alert checks.
             Try
@@ -243,13 +243,13 @@ Partial Public Class ucMainStatus
                 End If
 
                 ' Unless a service handles kiosk transactions, they are processed and then
-                ' exported on this UI timer. Any failure is swallowed by the Catch below.
+                ' exported on this UI timer. Any failure is logged by the Catch below.
                 If Not Globals.GlobalSettings.UserOptions.KioskProcessWithService("") Then
                     KioskTransaction.ProcessKioskTransactions()
                     KioskTransaction.ExportKioskTransactions()
                 End If
             Catch ex As Exception
-
+                EventLogEntry(Me.GetType, "Status timer exception: ", EventLogType.Error, ex)
             End Try
         Catch Ex As SqlClient.SqlException
             ' With HideTimerExceptions set, the error is logged and the tick ends quietly.
