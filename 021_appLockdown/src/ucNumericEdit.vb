@@ -76,7 +76,7 @@ Public Class ucNumericEdit
                     If Me.Text.Length > 0 Then
                         sAllowedChars = Mid(Me.Text, 1, Me.SelectionStart) & e.KeyChar & Mid(Me.Text, Me.SelectionStart + 1)
                     Else
-                        sAllowedChars = ""
+                        sAllowedChars = e.KeyChar
                     End If
                 End If
 
@@ -104,7 +104,7 @@ Public Class ucNumericEdit
         Dim sBuffer As String
         Try
             sBuffer = _iValue.ToString
-            Me.Select(1, Me.Text.Length)
+            Me.Select(0, Me.Text.Length)
         Catch ex As Exception
 
         End Try
@@ -119,7 +119,7 @@ Public Class ucNumericEdit
             End If
             Call UpdateDisplay()
         Catch ex As Exception
-
+            Call UpdateDisplay()
         End Try
     End Sub
 
