@@ -45,9 +45,9 @@ Public Class ucOrderList
         End If
 
         If e.Row.Cells("IsVending").Value = True Then
-            e.Row.Cells("Vend").Value &= "True"
+            e.Row.Cells("Vend").Value = "True"
         Else
-            e.Row.Cells("Vend").Value &= "False"
+            e.Row.Cells("Vend").Value = "False"
         End If
 
         ' Without details the Amount cell is left blank.
