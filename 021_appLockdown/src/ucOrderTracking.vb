@@ -43,8 +43,9 @@ Public Class ucOrderTracking
                 Else
                     If _CustomerEntities.Count = 0 Then
                         AddMessage("Receipt " & ReceiptNumber & " was not found in the system.")
-                        ' The receipt was not found. The picker and the text are kept so the
-                        ' receipt can be rescanned.
+                        ' The receipt was not found. The picker is kept and the text is cleared so
+                        ' the receipt can be rescanned.
+                        txtCustomerEntityID.Text = ""
                         txtCustomerEntityID.Focus()
                     Else
                         AddMessage("Receipt " & ReceiptNumber & " has already been picked and verified.")
