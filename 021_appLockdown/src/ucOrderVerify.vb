@@ -369,7 +369,7 @@ Public Class ucOrderVerify
 
                 e.Row.Cells("Short Description").Value = pr.ShortDescription
                 e.Row.Cells("Order Code").Value = pr.OrderCode
-                e.Row.Cells("Stock Location").Value = invprod.StockLocation
+                If invprod IsNot Nothing Then e.Row.Cells("Stock Location").Value = invprod.StockLocation
 
                 ' A blank scan count becomes 0 and not verified, so the comparisons in CheckGrid
                 ' have numbers to work with.
@@ -732,6 +732,7 @@ Public Class ucOrderVerify
 #Region "Print Receipt"
 
     Private Sub PrintReceipt()
+        If _CustomerEntity Is Nothing Then Return
 
         ' Each lookup is cached and repeated only when the cached record belongs to another
         ' transaction or entity.
