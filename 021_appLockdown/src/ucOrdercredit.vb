@@ -225,7 +225,8 @@ Public Class ucOrderCredit
             Else
                 ' Rows already filled before the missing product keep their new pending
                 ' quantities.
-                Throw New Exception("Can not find item")
+                MessageBox.Show("Can not find item", "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Exit For
             End If
         Next
 
@@ -361,9 +362,9 @@ Public Class ucOrderCredit
             MessageBox.Show(ErrMsg, "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End If
 
-        If boolSaved Then
+        If boolSaved AndAlso ErrMsg = String.Empty Then
             RaiseEvent OrderSaved(Me, Me._Resident)
-        Else
+        ElseIf ErrMsg = String.Empty Then
             RaiseEvent OrderCancel(Me._Resident)
 
         End If
@@ -454,7 +455,7 @@ Public Class ucOrderCredit
             ' but I believe the comment is now being triggered which shouldn't happen, causing crash
             prodlist.DBFind(True, InventoryProductList.DBFindEnum.ByProductID, e.Cell.Row.Cells("ProductID").Value)
 
-            If prodlist IsNot Nothing Then
+            If prodlist.Count > 0 Then
                 prod = prodlist(0)
                 ' Onsite products need CREDIT_ONSITE_ORDER and other products need
                 ' CREDIT_ONLINE_ORDER. Without the matching flag the edit is cancelled and the
@@ -514,9 +515,9 @@ Public Class ucOrderCredit
 
     Private Sub gridTransactions_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles gridTransactions.KeyPress
         If Not Me.gridTransactions.ActiveCell Is Nothing Then
-            ' An empty or non-numeric cell is forced to 0 before the keystroke lands. The flag
+            ' An empty or non-numeric quantity cell is forced to 0 before the keystroke lands. The flag
             ' keeps BeforeCellUpdate from vetoing this reset.
-            If Not IsNumeric(Me.gridTransactions.ActiveCell.Text) Then
+            If Me.gridTransactions.ActiveCell.Column.Key = "QtyPendingCredit" AndAlso Not IsNumeric(Me.gridTransactions.ActiveCell.Text) Then
                 Me._AutoUpdateInProgress = True
                 Me.gridTransactions.ActiveCell.Value = 0
                 Me._AutoUpdateInProgress = False
@@ -585,6 +586,7 @@ Public Class ucOrderCredit
 
         ' The dropdown is sorted by description.
         crl.ActivateFilter("", "CodeDescription asc", DataViewRowState.CurrentRows)
+        Me._HaveCreditReasons = False
         vli = New Infragistics.Win.ValueListItem
         vli.DisplayText = " "
         vli.DataValue = 0
