@@ -472,9 +472,11 @@ Public Class ucOrders
         Dim tfg As New TFGlobals
         TFGlobals.MainForm.DisplayStack.CloseScreen(Me, False)
 
-        ' An empty list raises OrderCancel instead of saving or posting. When the posting prompt
+        ' An order with no items raises OrderCancel instead of saving or posting. When the posting prompt
         ' is off, the order is always saved, never posted. No and Cancel at the prompt both save.
-        If _PreorderList.Count > 0 Then
+        Dim SubTotal, Total, Taxes, Items As Integer
+        _PreorderList.GetTotals("", 0, SubTotal, Taxes, Total, Items, True)
+        If Items > 0 Then
             Dim res As MsgBoxResult
             If GlobalSettings.UserOptions.CommissaryPostingPrompt = True Then
                 res = MsgBox("Post this order and bill the resident now?" & Chr(13) & Chr(10) & Chr(13) & Chr(10) & _
