@@ -336,6 +336,7 @@ Public Class ucPayrollReports
     End Function
 
     Private Function GetPayGradeFilter() As String
+        _PayGrades.DeactivateFilter()
         Dim sbFilter As New StringBuilder
         sbFilter.Append("(")
         Dim nCurrent As Integer = 0
@@ -453,11 +454,12 @@ Public Class ucPayrollReports
         'Find the longest string
         Dim nLongestChars As Long
         For Each str As Object In clb.Items
-            Dim graphic As Graphics = Graphics.FromImage(New Bitmap(1, 1))
-            Dim size As SizeF = graphic.MeasureString(str.ToString, clb.Font)
-            If size.Width > nLongestChars Then
-                nLongestChars = size.Width
-            End If
+            Using bmp As New Bitmap(1, 1), graphic As Graphics = Graphics.FromImage(bmp)
+                Dim size As SizeF = graphic.MeasureString(str.ToString, clb.Font)
+                If size.Width > nLongestChars Then
+                    nLongestChars = size.Width
+                End If
+            End Using
         Next
 
         'Take the width of the longest string and add the width of the vertical scroll bar 2x and 
