@@ -144,6 +144,7 @@ Public Class ucPerDiemReports
         Try
 
             ' A customer must be selected; DisplayCustomers stored the entity as DataValue.
+            If cmbCustomers.SelectedItem Is Nothing Then Return
             customerData = CType(cmbCustomers.SelectedItem.DataValue, FinancialEntity)
 
             customerDetails = customerData.GetCustomerDetail
