@@ -196,8 +196,10 @@ Public Class ucPropertyReports
 
     Public Function InventoryEntityID() As Integer
 
-        ' This expects a location to be selected; LoadInventoryLocationCombo selects the first one
-        ' whenever it adds any, so Start must run before View or Print.
+        ' LoadInventoryLocationCombo selects the first location whenever it adds any, so Start must
+        ' run before View or Print. With no active location nothing is selected, and 0 (no location
+        ' filter) is returned.
+        If cmbInventoryLocation.SelectedItem Is Nothing Then Return 0
         Return CInt(CType(cmbInventoryLocation.SelectedItem.DataValue, FinancialEntity).EntityID)
 
     End Function
