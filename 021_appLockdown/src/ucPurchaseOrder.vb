@@ -385,7 +385,11 @@ Public Class ucPurchaseOrder
                     dir.Create()
                 End If
 
-                System.IO.File.Move(File.FullName, System.IO.Path.Combine(dir.FullName, File.Name))
+                Dim dest As String = System.IO.Path.Combine(dir.FullName, File.Name)
+                If System.IO.File.Exists(dest) Then
+                    dest = System.IO.Path.Combine(dir.FullName, System.IO.Path.GetFileNameWithoutExtension(File.Name) & "_" & Now.ToString("yyyyMMddHHmmssfff") & File.Extension)
+                End If
+                System.IO.File.Move(File.FullName, dest)
                 File.Delete()
 
 
