@@ -150,7 +150,7 @@ Public Class ucPurchaseOrderRcv
             End If
         End If
         ' Rows with nothing received yet get the vendor's price as their starting unit cost.
-        If GlobalSettings.UserOptions.AutoFillPOReceiptPrices = True Then
+        If GlobalSettings.UserOptions.AutoFillPOReceiptPrices = True AndAlso e.ReInitialize = False Then
             If e.Row.Cells("UnitsReceived").Value = 0 Then
                 e.Row.Cells("UnitCost").Value = MoneyFormat(_VendorProducts.Find(libLockdown.VendorProductList.FindEnum.ByVendorProductID, e.Row.Cells("VendorProductID").Value, False).VendorPrice)
             End If
@@ -409,7 +409,9 @@ Public Class ucPurchaseOrderRcv
                     If ImportFile IsNot Nothing Then
                         Dim dirOld As New IO.DirectoryInfo(IO.Path.Combine(ImportFile.Directory.FullName, "OldPOReceipts"))
                         If dirOld.Exists = False Then dirOld.Create()
-                        System.IO.File.Move(ImportFile.FullName, IO.Path.Combine(dirOld.FullName, ImportFile.Name))
+                        Dim dest As String = IO.Path.Combine(dirOld.FullName, ImportFile.Name)
+                        If IO.File.Exists(dest) Then dest = IO.Path.Combine(dirOld.FullName, IO.Path.GetFileNameWithoutExtension(ImportFile.Name) & "_" & Now.ToString("yyyyMMddHHmmssfff") & ImportFile.Extension)
+                        System.IO.File.Move(ImportFile.FullName, dest)
                         ImportFile.Delete()
                     End If
 
