@@ -176,7 +176,7 @@ Public Class ucRecurringJobAssignment
     End Sub
 
     Public Sub cmdRemove_click(sender As Object, e As EventArgs) Handles cmdRemove.Click
-        For Each r As Infragistics.Win.UltraWinGrid.UltraGridRow In gridAssignments.Selected.Rows
+        For Each r As Infragistics.Win.UltraWinGrid.UltraGridRow In gridAssignments.Selected.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow)().ToList()
             Dim assignment As JobAssignment = _JobAssignmentDisplay.Find(JobAssignmentsList.FindEnum.ByJobAssignmentID, r.Cells("JobAssignmentID").Value)
             If assignment IsNot Nothing Then
                 ' Removal goes to the database right away and does not wait for Save.
@@ -184,8 +184,8 @@ Public Class ucRecurringJobAssignment
                 assignment.DBUpdate(Nothing)
                 r.Delete(False)
             End If
-            DisplayGrid()
         Next
+        DisplayGrid()
     End Sub
 
     Private Sub picSearch_Click(sender As Object, e As EventArgs) Handles picSearch.Click
