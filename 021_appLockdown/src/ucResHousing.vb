@@ -231,7 +231,8 @@ Public Class ucResHousing
                 ' A resident missing from the reloaded search is fetched on its own by EntityID.
                 If Existing Is Nothing Then
                     TempList.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, TempHousing.EntityID)
-                    Existing = TempList(0)
+                    Existing = TempList.Find(TempHousing.EntityID)
+                    If Existing Is Nothing Then Continue For
                 End If
                 Existing.Location1 = TempHousing.Location1
                 Existing.Location2 = TempHousing.Location2
