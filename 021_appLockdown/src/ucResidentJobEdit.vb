@@ -126,6 +126,7 @@ Public Class ucResidentJobEdit
                 Edit.Resident = _Inmate
                 Edit.Assignment = JobAssignment(0)
                 Edit.ShowDialog()
+                Edit.Dispose()
 
                 ' The list reloads whether the dialog saved or was cancelled.
                 LoadJobs()
@@ -170,6 +171,7 @@ Public Class ucResidentJobEdit
         Edit.Resident = _Inmate
         Edit.Assignment = New JobAssignment
         Edit.ShowDialog()
+        Edit.Dispose()
 
         LoadJobs()
 
