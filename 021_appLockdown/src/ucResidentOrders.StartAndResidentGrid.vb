@@ -220,6 +220,7 @@ Partial Public Class ucResidentOrders
             Me.cmdSend.Enabled = False
             Me.cmdPostOnsite.Enabled = False
             Me.UcAccountFind1.Enabled = False
+            Me.gridResidents.Enabled = False
             Me.lblPostingInProgress.Visible = True
         Else
             Me.cmdDelete.Enabled = True
@@ -230,6 +231,7 @@ Partial Public Class ucResidentOrders
             Me.cmdSend.Enabled = True
             Me.cmdPostOnsite.Enabled = True
             Me.UcAccountFind1.Enabled = True
+            Me.gridResidents.Enabled = True
             Me.lblPostingInProgress.Visible = False
         End If
     End Sub
