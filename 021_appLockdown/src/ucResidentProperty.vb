@@ -85,19 +85,19 @@ Public Class ucResidentProperty
             If cmbSearchBy.SelectedIndex = SearchByEnum.SearchByItemNumber Then
                 ' Single quotes are doubled so the typed text stays inside the filter string
                 ' literal.
-                _ResidentPropertyList.ActivateFilter("ItemNumber like '%" & txtFilter.Text.Trim.Replace("'", "''") & "%'", "", DataViewRowState.CurrentRows)
+                _ResidentPropertyList.ActivateFilter("ItemNumber like '%" & EscapeLikeValue(txtFilter.Text.Trim) & "%'", "", DataViewRowState.CurrentRows)
             ElseIf cmbSearchBy.SelectedIndex = SearchByEnum.SearchByLocation Then
                 ' Location and resident searches match residents first, then keep only property
                 ' rows whose EntityID is in that set.
                 Dim List As New FinancialEntityList
                 List.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident)
                 ' A match in any one of the four location fields is enough.
-                List.ActivateFilter("Location1 like '%" & txtFilter.Text.Trim.Replace("'", "''") & "%' OR Location2 like '%" & txtFilter.Text.Trim.Replace("'", "''") & "%' OR Location3 like '%" & txtFilter.Text.Trim.Replace("'", "''") & "%' OR Location4 like '%" & txtFilter.Text.Trim.Replace("'", "''") & "%'", "", DataViewRowState.CurrentRows)
+                List.ActivateFilter("Location1 like '%" & EscapeLikeValue(txtFilter.Text.Trim) & "%' OR Location2 like '%" & EscapeLikeValue(txtFilter.Text.Trim) & "%' OR Location3 like '%" & EscapeLikeValue(txtFilter.Text.Trim) & "%' OR Location4 like '%" & EscapeLikeValue(txtFilter.Text.Trim) & "%'", "", DataViewRowState.CurrentRows)
                 _ResidentPropertyList.ActivateFilter("EntityID IN " & List.BuildEntityIDListString, "", DataViewRowState.CurrentRows)
             ElseIf cmbSearchBy.SelectedIndex = SearchByEnum.SearchByResident Then
                 Dim List As New FinancialEntityList
                 List.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident)
-                List.ActivateFilter("SSNString like '%" & txtFilter.Text.Trim.Replace("'", "''") & "%'", "", DataViewRowState.CurrentRows)
+                List.ActivateFilter("SSNString like '%" & EscapeLikeValue(txtFilter.Text.Trim) & "%'", "", DataViewRowState.CurrentRows)
                 _ResidentPropertyList.ActivateFilter("EntityID IN " & List.BuildEntityIDListString, "", DataViewRowState.CurrentRows)
             Else
                 _ResidentPropertyList.DeactivateFilter()
@@ -312,6 +312,10 @@ Public Class ucResidentProperty
         DisplayPropertyGroups()
         ' The menu is rebuilt and then the saved index is checked again, so the group entries must
         ' keep the same order across a rebuild.
+        For Each vMenu In lblView.ContextMenu.MenuItems
+            vMenu.Checked = False
+        Next
+        lblView.ContextMenu.MenuItems(If(_PropertyDisplay = PropertyDisplayList.Assigned, 0, 1)).Checked = True
         lblView.ContextMenu.MenuItems(MenuID).Checked = True
 
 
@@ -410,6 +414,10 @@ Public Class ucResidentProperty
             End If
         Next
         DisplayPropertyGroups()
+        For Each vMenu In lblView.ContextMenu.MenuItems
+            vMenu.Checked = False
+        Next
+        lblView.ContextMenu.MenuItems(If(_PropertyDisplay = PropertyDisplayList.Assigned, 0, 1)).Checked = True
         lblView.ContextMenu.MenuItems(MenuID).Checked = True
     End Sub
     Private Sub cmdRetire_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRetire.Click
@@ -499,8 +507,8 @@ Public Class ucResidentProperty
         Dim Entity As FinancialEntity
         Dim List As New FinancialEntityList
 
-        ' Only active inventory locations are offered. InventoryEntityID needs a selected item, so
-        ' at least one active location is expected.
+        ' Only active inventory locations are offered. With none, nothing is selected and
+        ' InventoryEntityID gives 0 (no location filter).
         List.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory, True)
         For Each Entity In List
             If Entity.IsActive Then
@@ -535,6 +543,7 @@ Public Class ucResidentProperty
     ''' Reads the EntityID of the location currently selected in cmbInventoryLocation.
     ''' </summary>
     Public Function InventoryEntityID() As Integer
+        If cmbInventoryLocation.SelectedItem Is Nothing Then Return 0
         InventoryEntityID = DirectCast(cmbInventoryLocation.SelectedItem.DataValue, FinancialEntity).EntityID
     End Function
 
@@ -545,6 +554,20 @@ Public Class ucResidentProperty
     Private Sub cmbInventoryLocation_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles cmbInventoryLocation.SelectionChangeCommitted
         LoadProperty()
     End Sub
+    Private Function EscapeLikeValue(ByVal Value As String) As String
+        Dim sb As New System.Text.StringBuilder
+        For Each c As Char In Value
+            Select Case c
+                Case "*"c, "%"c, "["c, "]"c
+                    sb.Append("[").Append(c).Append("]")
+                Case "'"c
+                    sb.Append("''")
+                Case Else
+                    sb.Append(c)
+            End Select
+        Next
+        Return sb.ToString
+    End Function
     Private Sub SaveSelectedRow()
         ' Cleared first, so that an empty selection does not restore an older row.
         _SelectedGUIDReference = ""
