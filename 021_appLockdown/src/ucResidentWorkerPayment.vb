@@ -66,9 +66,18 @@ Public Class ucResidentWorkerPayment
 
         If Not _ResidentForRelease Is Nothing Then
             If GlobalSettings.UserOptions.PayrollMethod = Transaction.PayrollType.Trays Then
-                ' Under Trays the month after the latest payroll is selected. ValueChanged then
-                ' sets the date pickers from it.
-                cmbMonths.SelectedIndex = _ResidentForRelease.GetLatestPayrollDate().AddMonths(1).Month - 1
+                ' Under Trays the month after the latest payroll is selected when its year and month
+                ' are in the loaded lists. ValueChanged then sets the date pickers from it.
+                Dim dtNextPayroll As Date = _ResidentForRelease.GetLatestPayrollDate().AddMonths(1)
+                For intYearIndex As Integer = 0 To cmbYear.Items.Count - 1
+                    If cmbYear.Items(intYearIndex).DataValue = dtNextPayroll.Year Then
+                        cmbYear.SelectedIndex = intYearIndex
+                        If dtNextPayroll.Month <= cmbMonths.Items.Count Then
+                            cmbMonths.SelectedIndex = dtNextPayroll.Month - 1
+                        End If
+                        Exit For
+                    End If
+                Next
             Else
                 ' The period starts the day after the resident's latest payroll.
                 dtStartDate.Value = _ResidentForRelease.GetLatestPayrollDate().AddDays(1)
