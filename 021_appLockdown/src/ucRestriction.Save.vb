@@ -106,7 +106,7 @@ Partial Public Class ucRestriction
               Restriction.PriceListID = cmbPricelist.SelectedItem.DataValue
             End If
 
-            If cmbPricelist.SelectedIndex >= 0 Then
+            If cmbSiteCustomer.SelectedIndex >= 0 Then
               Restriction.CustomerSiteID = cmbSiteCustomer.SelectedItem.DataValue
             End If
 
@@ -362,7 +362,7 @@ Partial Public Class ucRestriction
       End If
 
     Catch ex As Exception
-      MsgBox("One of the entries cannot be saved." & vbNewLine & ex.Message)
+      Throw New Exception("One of the entries cannot be saved." & vbNewLine & ex.Message, ex)
     End Try
 
   End Sub
@@ -393,7 +393,7 @@ Partial Public Class ucRestriction
         Limit.Period = -1
       End If
     Catch ex As Exception
-      MsgBox("One of the entries cannot be saved." & vbNewLine & ex.Message)
+      Throw New Exception("One of the entries cannot be saved." & vbNewLine & ex.Message, ex)
     End Try
 
   End Sub
