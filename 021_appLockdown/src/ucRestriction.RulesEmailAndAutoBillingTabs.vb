@@ -160,7 +160,7 @@ Partial Public Class ucRestriction
         ' current selection is left as it was.
         Do While itemEnum.MoveNext
             item = itemEnum.Current
-            If item.DataValue = Restriction.FacilityID Then
+            If Not Restriction Is Nothing AndAlso item.DataValue = Restriction.FacilityID Then
                 cmbFacility.SelectedItem = item
             End If
         Loop
@@ -230,7 +230,7 @@ Partial Public Class ucRestriction
     Private Sub gridRestrictionFunds_InitializeRow(sender As Object, e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs) Handles gridRestrictionFunds.InitializeRow
         If e.ReInitialize = False Then
             Dim rf As RestrictionFund
-            rf = _RestrictionFunds.Find(_Restriction.RestrictionID, e.Row.Cells("EntityID").Value)
+            If Not _Restriction Is Nothing Then rf = _RestrictionFunds.Find(_Restriction.RestrictionID, e.Row.Cells("EntityID").Value)
 
             If Not rf Is Nothing Then
                 e.Row.Cells("NoBilling").Value = rf.NoBilling
