@@ -151,6 +151,7 @@ Partial Public Class ucRestriction
     If MsgBox("Any unsaved changes will be lost. Would you like to continue?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
       Dim frm As New frmRestrictionPriorityEdit(Me.Restriction)
       frm.ShowDialog()
+      frm.Dispose()
       Me.timStart.Enabled = True
     End If
   End Sub
