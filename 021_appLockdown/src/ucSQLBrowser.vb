@@ -19,9 +19,10 @@ Public Class ucSQLBrowser
     Private Sub cmdQuery_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdQuery.Click
 
         ' Case-insensitive text check: any query containing "UPDATE " must also contain " WHERE ",
-        ' with spaces on both sides.
-        If Me.txtQuery.Text.ToUpper.IndexOf("UPDATE ") > -1 Then
-            If Me.txtQuery.Text.ToUpper.IndexOf(" WHERE ") < 0 Then
+        ' with spaces on both sides. Line breaks count as spaces.
+        Dim queryText As String = Me.txtQuery.Text.ToUpper.Replace(vbCr, " ").Replace(vbLf, " ")
+        If queryText.IndexOf("UPDATE ") > -1 Then
+            If queryText.IndexOf(" WHERE ") < 0 Then
                 MessageBox.Show("Update query without where clause is not allowed.")
                 Exit Sub
             End If
