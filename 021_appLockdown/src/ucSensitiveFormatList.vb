@@ -131,6 +131,7 @@ Public Class ucSensitiveFormatList
                 sNewField = frmEdit.StoredField
                 sNewFields &= modMisc.SensitiveSearchStringFromField(sNewField)
             End If
+            frmEdit.Dispose()
 
         Else
             frmEdit = New frmSensitiveSearchFieldEdit
@@ -157,6 +158,7 @@ Public Class ucSensitiveFormatList
 
                 sNewFields = sbFields.ToString
             End If
+            frmEdit.Dispose()
 
         End If
 
