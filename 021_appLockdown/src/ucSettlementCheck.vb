@@ -309,12 +309,14 @@ Public Class ucSettlementCheck
                     ' A hidden savings column is forced to zero so it adds nothing to the
                     ' total.
                     e.Row.Cells("Savings1").Value = 0
+                    ArrBalances(1) = 0
                 End If
 
                 If Savings2Enabled Then
                     e.Row.Cells("Savings2").Value = ArrBalances(2)
                 Else
                     e.Row.Cells("Savings2").Value = 0
+                    ArrBalances(2) = 0
                 End If
 
                 e.Row.Cells("Include").Value = _dctInclude.Item(CLng(e.Row.Cells("EntityID").Value))
@@ -452,6 +454,7 @@ Public Class ucSettlementCheck
             cmbToBankAccount.Items.Add(itmItem)
             cmbToBankAccount.Visible = True
             cmbToBankAccount.SelectedIndex = 0
+            _ToBankAccount = Nothing
         End If
         ' LoadFromBankAccounts checks only ACHOnly and can show the check again. The ACH
         ' setting must be re-applied here, after it.
