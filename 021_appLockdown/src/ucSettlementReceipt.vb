@@ -29,7 +29,9 @@ Public Class ucSettlementReceipt
 
         ' The field keeps only the account of the last row initialized.
         BankAccount = BankAccounts.Find(BankAccountList.FindEnum.ByID, e.Row.Cells("BankAccountID").Value)
-        e.Row.Cells("From").Value = BankAccount.AccountName
+        If BankAccount IsNot Nothing Then
+            e.Row.Cells("From").Value = BankAccount.AccountName
+        End If
 
     End Sub
 
