@@ -121,6 +121,8 @@ Public Class ucSweepHistory
                         PrintReceipt(ViewPrintEnum.Print, TID, False, False)
                         MsgBox("The sweep has been voided.")
                         Me.gridTransactions.UpdateData()
+                        LoadTransactions()
+                        BindGrids()
                     Catch ex As Exception
                         MsgBox("There has been an error voiding this transaction because:" & vbNewLine & ex.Message)
                     End Try
