@@ -226,7 +226,7 @@ Public Class ucTagPrinting
                 RunRemittanceReport(Destination, iCheckNumber)
             End If
 
-            If chkTagSummary.Checked And FundSelectionCheck() Then
+            If chkTagSummary.Checked AndAlso FundSelectionCheck() Then
                 RunTagSummaryReport(Destination)
             End If
         Finally
