@@ -228,14 +228,14 @@ Public Class ucTagSweep
     ' Rechecked here because the ticks may have changed since the last bind.
     If lTotalRemittance > objFund.GetPrimaryAccountBalance(_CashDrawer.BankAccountID) Then
       MsgBox(objFund.DisplayName & " does not have enough funds to complete this transaction.", MsgBoxStyle.Exclamation, "Insufficient Funds")
-      Return
+      If objFund.IgnoreNSFCheckDisburse = False Then Return
     End If
 
     For Each row As Infragistics.Win.UltraWinGrid.UltraGridRow In gridTags.Rows
 
       ' Inclusion comes from _dctInclude, not the Include cell. Hidden rows are still in
       ' gridTags.Rows.
-      If _dctInclude(CLng(row.Cells("TagID").Value)) = True Then
+      If row.Hidden = False AndAlso _dctInclude(CLng(row.Cells("TagID").Value)) = True Then
         Dim objTag As Tag = Tags.Find(TagList.FindEnum.ByTagID, row.Cells("TagID").Value)
 
         ' A per-tag Paid To is required only in one-check-per-tag mode. All missing names are
@@ -308,6 +308,7 @@ Public Class ucTagSweep
     Catch ex As Exception
       _ChecksPrinted.Clear()
       bSuccess = False
+      MsgBox(ex.Message, MsgBoxStyle.Critical)
     End Try
 
     If bSuccess Then
@@ -482,7 +483,7 @@ Public Class ucTagSweep
       Dim iCount As Integer = 0
 
       For Each row As Infragistics.Win.UltraWinGrid.UltraGridRow In gridTags.Rows
-        If _dctInclude(CLng(row.Cells("TagID").Value)) = True Then
+        If row.Hidden = False AndAlso _dctInclude(CLng(row.Cells("TagID").Value)) = True Then
           sFilter &= "," & CLng(row.Cells("TagID").Value)
           iCount += 1
         End If
@@ -567,7 +568,7 @@ Public Class ucTagSweep
   Private Function CalculateRemittanceAmount() As Long
     Dim total As Long = 0
     For Each row As Infragistics.Win.UltraWinGrid.UltraGridRow In gridTags.Rows
-      If _dctInclude(CLng(row.Cells("TagID").Value)) = True Then
+      If row.Hidden = False AndAlso _dctInclude(CLng(row.Cells("TagID").Value)) = True Then
         total += _dctBalances(CLng(row.Cells("TagID").Value))
       End If
     Next
