@@ -169,6 +169,7 @@ Partial Public Class ucTransactionList
         End Get
         Set(ByVal Value As DisplayPeriodEnum)
             _DisplayPeriod = Value
+            LoadTransactions()
             UpdateDisplay()
         End Set
     End Property
