@@ -261,7 +261,8 @@ Public Class ucTransactionTagging
 
     ''' <summary>
     ''' The list is reloaded only if one is already showing; otherwise the checkbox applies at the
-    ''' next Load. InitializeRow reuses the remittance lists from the last Load.
+    ''' next Load. InitializeRow reuses the pre-query lists from the last Load; the parent list is
+    ''' rebuilt here so it covers any added credits.
     ''' </summary>
     Private Sub chkShowCredits_CheckedChanged(sender As Object, e As EventArgs) Handles chkShowCredits.CheckedChanged
 
@@ -290,6 +291,8 @@ Public Class ucTransactionTagging
                     gridTags.DisplayLayout.Bands(0).Columns("TranType").Hidden = True
                 End If
                 _Transactions.LoadDetailList()
+                tmpParentTransactions.DBFind(True, TransactionList.DBFindEnum.TransactionsByOrigTransactionIDList, _Transactions.BuildTransactionIDList)
+                tmpParentTransactions.LoadDetailList()
                 DisplayTransactions()
             End If
         End If
