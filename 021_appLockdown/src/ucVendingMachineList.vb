@@ -75,8 +75,8 @@ Public Class ucVendingMachineList
             Dim vm As VendingMachine
             vm = _VendingMachines.FindByType(VendingMachineList.FindEnum.ByVendingMachineID, CInt(gridVendingMachines.Selected.Rows(0).Cells("VendingMachineID").Value))
             ' GUIDReference is compared as a "D" format string, which is hyphenated with no
-            ' braces. An unlinked machine is refused before any flip or save.
-            If vm.GUIDReference = Guid.Empty.ToString("D") Then
+            ' braces. Enabling an unlinked machine is refused before any flip or save.
+            If Not vm.IsActive AndAlso vm.GUIDReference = Guid.Empty.ToString("D") Then
                 MsgBox("This vending machine must be linked to the website before it can be enabled.", MsgBoxStyle.Information)
             Else
                 vm.IsActive = Not vm.IsActive
