@@ -40,9 +40,9 @@ Partial Public Class ucVoidTransaction
 
             Dim td As New TransactionDetailList
 
-            ' Needs at least one selected grid row; with several selected, only the first row's
+            ' Looks up only when a grid row is selected; with several selected, only the first row's
             ' TransactionID is looked up.
-            td.DBFind(True, libLockdown.TransactionDetailList.DBFindEnum.ByTransactionID, gridTransactions.Selected.Rows(0).Cells("TransactionID").Value)
+            If gridTransactions.Selected.Rows.Count > 0 Then td.DBFind(True, libLockdown.TransactionDetailList.DBFindEnum.ByTransactionID, gridTransactions.Selected.Rows(0).Cells("TransactionID").Value)
 
             ' When no detail record is found, lblDepositor keeps the text it already had, and that
             ' text still decides visibility below.
