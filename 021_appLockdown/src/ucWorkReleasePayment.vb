@@ -96,7 +96,7 @@ Public Class ucWorkReleasePayment
 
     Private Sub UpdateDisplay()
 
-        ' Any exception while refreshing is caught and dropped, so the screen keeps whatever state
+        ' Any exception while refreshing is caught and shown, and the screen keeps whatever state
         ' it had reached.
         Try
             If GlobalSettings.UserOptions.WorkSignoutGrossAmount Then
@@ -137,7 +137,7 @@ Public Class ucWorkReleasePayment
                 CalculateIntervalWorked()
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -165,7 +165,7 @@ Public Class ucWorkReleasePayment
         For Each row As Infragistics.Win.UltraWinGrid.UltraGridRow In gridResidents.Rows
             Dim emp As FinancialEntity = _Employers.Find(CLng(row.Cells("EmployerEntityID").Text.Trim))
             Dim detail As CustomerDetail = _EmployerDetails.Find(emp.EntityID)
-            If detail.CommissionRate > nmFeePercent.Value Then
+            If detail.CommissionRate / 1000 > nmFeePercent.Value Then
                 nmFeePercent.Value = detail.CommissionRate / 1000
             End If
             row.Cells("Employer").Value = emp.Name
@@ -317,7 +317,7 @@ Public Class ucWorkReleasePayment
         Try
             Dim ok As Boolean = True
 
-            If gridResidents.Rows.Count > 0 OrElse ((_Entity IsNot Nothing AndAlso _EmployerEntity IsNot Nothing) AndAlso GlobalSettings.UserOptions.WorkReleaseSimplePaychecksEnabled) Then
+            If (gridResidents.Rows.Count > 0 AndAlso Not GlobalSettings.UserOptions.WorkReleaseSimplePaychecksEnabled) OrElse ((_Entity IsNot Nothing AndAlso _EmployerEntity IsNot Nothing) AndAlso GlobalSettings.UserOptions.WorkReleaseSimplePaychecksEnabled) Then
 
                 _Total = UcAdd1.nmAmount.Value
 
@@ -502,7 +502,7 @@ Public Class ucWorkReleasePayment
     End Function
     ''' <summary>
     ''' Sets the interval count to the number of distinct calendar weeks among the checked signouts.
-    ''' Weeks start on Sunday, under the en-US calendar with the FirstDay rule. Checked days on a
+    ''' Weeks start on Sunday, under the en-US calendar. Checked days on a
     ''' Monday and a Friday of one week plus the next Tuesday give 2.
     ''' </summary>
     Private Sub CalculateIntervalWorked()
@@ -522,7 +522,7 @@ Public Class ucWorkReleasePayment
             If workSignoutIDs.Contains(w.WorkSignoutID) Then
                 ' Only DateOut decides the week, so a signout that runs past Saturday midnight
                 ' counts in the week it began.
-                Dim i As Integer = Calendar.GetWeekOfYear(w.DateOut, Globalization.CalendarWeekRule.FirstDay, DayOfWeek.Sunday)
+                Dim i As Date = w.DateOut.Date.AddDays(-CInt(Calendar.GetDayOfWeek(w.DateOut)))
                 If Not weeksWorked.Contains(i) Then
                     weeksWorked.Add(i)
                 End If
