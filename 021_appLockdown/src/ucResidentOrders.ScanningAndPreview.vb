@@ -92,7 +92,7 @@ Partial Public Class ucResidentOrders
         Try
             ' Imported sheets are read from the current facility's folder under the site folder.
             Dim SiteDir As String = IO.Path.Combine(GlobalSettings.StationConfig.SiteFolder, GlobalSettings.CurrentFacility.FacilityCode)
-            Dim DialogInstance As frmFileSelect = New frmFileSelect(SiteDir, "*.sof", IO.SearchOption.TopDirectoryOnly)
+            Using DialogInstance As frmFileSelect = New frmFileSelect(SiteDir, "*.sof", IO.SearchOption.TopDirectoryOnly)
             If DialogInstance.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 ' _bScanning is set only once a file is chosen; cancelling the picker leaves it at
                 ' whatever value it already held.
@@ -119,6 +119,7 @@ Partial Public Class ucResidentOrders
                     _bScanning = False
                 End Try
             End If
+            End Using
         Catch ex As IO.IOException
             MessageBox.Show("Error opening file " & filename & "." & vbCrLf & vbCrLf & ex.Message, "File Error", MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
             _bScanning = False
