@@ -86,11 +86,11 @@ Public Class frmINVPriceListPrint
     Private Sub chkSelectAll_Click(sender As Object, e As EventArgs) _
         Handles chkSelectAll.Click, chkSelectAll.DoubleClick
 
-        ' Every location is set to the opposite of chkSelectAll.Checked as read when this handler
-        ' runs, for both click and double-click.
+        ' Every location is set to chkSelectAll.Checked as read when this handler runs, for both
+        ' click and double-click; on a click the box has already toggled.
         Dim i As Integer
 
-        If Me.chkSelectAll.Checked = True Then
+        If Me.chkSelectAll.Checked = False Then
             For i = 0 To Me.listInventoryLocations.Items.Count - 1
                 Me.listInventoryLocations.SetItemChecked(i, False)
             Next
