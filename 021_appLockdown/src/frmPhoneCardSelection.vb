@@ -33,7 +33,7 @@ Public Class frmPhoneCardSelection
         Dim PG As New PropertyGroupList
 
         ' This must run before InventoryEntityID, which reads the selected warehouse. With no
-        ' active warehouse nothing is selected and that lookup fails.
+        ' active warehouse nothing is selected and that lookup gives 0 (no location filter).
         LoadInventoryLocationCombo(cmbInventoryLocation, Nothing)
 
         PG.DBFind(PropertyGroupList.DBFindEnum.ByID, GlobalSettings.UserOptions.PhoneCardGroup)
@@ -228,6 +228,7 @@ Public Class frmPhoneCardSelection
     End Sub
 
     Public Function InventoryEntityID() As Integer
+        If cmbInventoryLocation.SelectedItem Is Nothing Then Return 0
         Return CType(cmbInventoryLocation.SelectedItem.DataValue, FinancialEntity).EntityID
     End Function
 
