@@ -436,8 +436,10 @@ Public Class frmPropertyAssignment
     End Sub
 
     Public Function InventoryEntityID() As Integer
-        ' Requires a selected combo item whose DataValue is a FinancialEntity, as added in
-        ' LoadInventoryLocationCombo.
+        ' The selected combo item's DataValue is a FinancialEntity, as added in
+        ' LoadInventoryLocationCombo. With no active location nothing is selected and 0 (no
+        ' location filter) is returned.
+        If cmbInventoryLocation.SelectedItem Is Nothing Then Return 0
         Return CType(cmbInventoryLocation.SelectedItem.DataValue, FinancialEntity).EntityID
     End Function
 
