@@ -364,6 +364,7 @@ Partial Public Class ucInmate
                                                         inventoryPickDlg.ShowDialog()
                                                     End While
                                                     dest = inventoryPickDlg.SelectedInventoryLocation
+                                                    inventoryPickDlg.Dispose()
                                                 End If
                                             End If
                                             Dim bTrackedPropertyWithoutBalance = False
