@@ -354,6 +354,7 @@ Partial Public Class ucInmate
         je.Resident = _Inmate
         je.Assignment = New JobAssignment
         je.ShowDialog()
+        je.Dispose()
 
         ' The list reloads whether the dialog saved or was cancelled.
         LoadJobs()
@@ -368,6 +369,7 @@ Partial Public Class ucInmate
                 je.Resident = _Inmate
                 je.Assignment = jal(0)
                 je.ShowDialog()
+                je.Dispose()
                 ' The assignment is read fresh by its ID before editing, and the grid is reloaded
                 ' afterwards.
                 LoadJobs()
