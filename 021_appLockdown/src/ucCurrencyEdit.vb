@@ -80,9 +80,8 @@ Public Class ucCurrencyEdit
                         ' SelectionStart + 1 is the character after the caret.
                         sNewValue = Mid(Me.Text, 1, Me.SelectionStart) & e.KeyChar & Mid(Me.Text, Me.SelectionStart + 1)
                     Else
-                        ' An empty box gives an empty candidate, which fails IsNumeric, so the key
-                        ' is refused.
-                        sNewValue = ""
+                        ' In an empty box the key alone is the candidate.
+                        sNewValue = e.KeyChar
                     End If
                 End If
                 If Not IsNumeric(sNewValue) Then
@@ -113,14 +112,14 @@ Public Class ucCurrencyEdit
                 sNewValue = sNewValue & Mid(sValue, 1, sValue.Length - 2) & "." & Mid(sValue, sValue.Length - 1, sValue.Length)
             Else
                 If Math.Abs(_iValue) >= 10 Then
-                    sNewValue = sNewValue & "." & _iValue.ToString
+                    sNewValue = sNewValue & If(_iValue < 0, "-", "") & "." & Math.Abs(_iValue).ToString
                 Else
                     ' Pads a single digit so that 5 cents shows as ".05".
-                    sNewValue = sNewValue & ".0" & _iValue.ToString
+                    sNewValue = sNewValue & If(_iValue < 0, "-", "") & ".0" & Math.Abs(_iValue).ToString
                 End If
             End If
             Me.Text = sNewValue
-            Me.Select(1, Me.Text.Length)
+            Me.Select(0, Me.Text.Length)
         Catch ex As Exception
 
         End Try
