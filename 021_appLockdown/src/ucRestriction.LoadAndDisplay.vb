@@ -38,9 +38,9 @@ Partial Public Class ucRestriction
 
     Private Sub LoadFundRestrictions()
         FinancialEntityList1.DBFind(True, FinancialEntityList.DBFindEnum.All, FinancialEntity.EntityGroupEnum.SiteFund)
-        ' _Restriction must already be set. The grid shows every fund, and the funds linked to
-        ' this restriction are loaded separately into _RestrictionFunds.
-        _RestrictionFunds.DBFind(True, RestrictionFundList.DBFindEnum.ByRestrictionID, _Restriction.RestrictionID)
+        ' The grid shows every fund, and the funds linked to the loaded restriction, if any, are
+        ' loaded separately into _RestrictionFunds.
+        If Not _Restriction Is Nothing Then _RestrictionFunds.DBFind(True, RestrictionFundList.DBFindEnum.ByRestrictionID, _Restriction.RestrictionID)
 
         gridRestrictionFunds.BeginUpdate()
         gridRestrictionFunds.DataSource = FinancialEntityList1
