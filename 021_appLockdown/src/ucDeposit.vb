@@ -489,7 +489,7 @@ Public Class ucDeposit
     End Sub
 
     Private Sub picViewTriangle_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picViewTriangle.MouseDown
-        Me.lblView.ContextMenu.Show(Me.lblView, New Point(e.X, e.Y))
+        Me.lblView.ContextMenu.Show(Me.picViewTriangle, New Point(e.X, e.Y))
     End Sub
 
     Private Sub gridTransactions_InitializeRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs) Handles gridTransactions.InitializeRow
