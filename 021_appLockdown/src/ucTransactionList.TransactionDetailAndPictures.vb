@@ -753,7 +753,7 @@ Partial Class ucTransactionList
     End Sub
 
     Private Sub picViewTriangle_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles picViewTriangle.MouseDown
-        lblView.ContextMenu.Show(lblView, New System.Drawing.Point(e.X, e.Y))
+        lblView.ContextMenu.Show(picViewTriangle, New System.Drawing.Point(e.X, e.Y))
     End Sub
 
     Private Sub mnuChecks_Click(sender As Object, e As EventArgs) Handles mnuChecks.Click
