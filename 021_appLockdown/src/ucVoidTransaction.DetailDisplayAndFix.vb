@@ -148,7 +148,7 @@ Partial Public Class ucVoidTransaction
     End Sub
 
     Private Sub picViewTriangle_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picViewTriangle.MouseDown
-        lblView.ContextMenu.Show(lblView, New Point(e.X, e.Y))
+        lblView.ContextMenu.Show(picViewTriangle, New Point(e.X, e.Y))
     End Sub
 
     Private Sub mnuChecks_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuChecks.Click
