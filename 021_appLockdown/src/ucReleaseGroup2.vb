@@ -49,6 +49,9 @@ Public Class ucReleaseGroup2
 
         If CDList.Count > 0 Then
             _SavingsCashDrawer = CDList(0)
+        Else
+            ' With no matching drawer, savings are taken as held in the current drawer.
+            _SavingsCashDrawer = GlobalSettings.CashDrawer
         End If
 
         If Not _SavingsCashDrawer Is Nothing Then
@@ -163,6 +166,7 @@ Public Class ucReleaseGroup2
             Me.gridResidents.Refresh()
         Else
             Me.gridResidents.Visible = False
+            Me.gridResidents.EndUpdate()
         End If
 
     End Sub
