@@ -89,6 +89,7 @@ Public Class ucRestrictGroup
             gridResidents.Refresh()
         Else
             gridResidents.Visible = False
+            gridResidents.EndUpdate()
         End If
     End Sub
 
