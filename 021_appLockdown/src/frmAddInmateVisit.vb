@@ -262,6 +262,7 @@ Public Class frmAddInmateVisit
             gridResidents.Refresh()
         Else
             gridResidents.Visible = False
+            gridResidents.EndUpdate()
         End If
     End Sub
 
