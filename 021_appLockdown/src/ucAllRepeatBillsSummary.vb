@@ -16,7 +16,7 @@ Public Class ucAllRepeatBillsSummary
     End Sub
 
     Public Sub Start()
-        _RepeatBills.DBFind(SavedTransactionList.DBFindEnum.ByUserID, "")
+        _RepeatBills.DBFind(SavedTransactionList.DBFindEnum.All, 0)
         _RepeatBills.ActivateFilter("", "Name ASC", DataViewRowState.CurrentRows)
         ' Hide save button if access is denied
         If Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.Billing) OrElse Not Globals.GlobalSettings.CurrentUser.IsAllowed(User.UserAccessFlag.Billing) Then
