@@ -160,6 +160,8 @@ Public Class ucWorkReleasePayment
             gridResidents.DataSource = _DisplayWorkReleases
             gridResidents.DataBind()
             gridResidents.EndUpdate()
+        Else
+            gridResidents.EndUpdate()
         End If
         nmFeePercent.Value = 0
         For Each row As Infragistics.Win.UltraWinGrid.UltraGridRow In gridResidents.Rows
