@@ -239,6 +239,27 @@ Public Class VisitAndBondTests
     End Sub
 
     ''' <summary>
+    ''' A bond sweep where the agency after another holds less than its bonds (part of its money
+    ''' paid out by check): the first agency's check is written and the screen closes; the short
+    ''' agency keeps its money.
+    ''' </summary>
+    <Fact>
+    Public Sub ABondSweepPaysTheAgencyBeforeOneShortOfFunds()
+        Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+        Dim Agency As FinancialEntity = NewAgency(Tag), Lacking As FinancialEntity = NewAgency("ZZ" & Tag)
+        Dim BondID As Long = PaidBond(Agency)
+        PaidBond(Lacking)
+        Lacking.CheckDisbursement(Globals.GlobalSettings.Database, Nothing, Lacking.CheckPayTo, New Random().Next(100000, 900000), 20000, "Refund", False, True, Now, Now, "", 0, 0, OpenSite.Bank.BankAccountID, False)
+        Try
+            Assert.Equal(Agency.EntityID, Sweep(False, Agency, BondID).PrimaryEntityID)
+            Assert.Equal(30000L, CLng(Lacking.GetPrimaryAccountBalance(OpenSite.Bank.BankAccountID)))
+        Finally
+            Lacking.IsActive = False
+            Lacking.DBUpdate()
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Bond Reports › Daily Payment Summary viewed for today, a day with a resident's bond-type
     ''' bill to an agency that names no bond (OrigTransactionID 0, no parent): the report lays the
     ''' day out with no error.
