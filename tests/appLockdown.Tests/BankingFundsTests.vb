@@ -377,4 +377,72 @@ Public Class BankingFundsTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Tag Remittance for a fund set to ignore insufficient funds on its checks, whose tagged $4.00
+    ''' was partly paid out by a check: Save warns and writes the tag's remittance check.
+    ''' </summary>
+    <Fact>
+    Public Sub TagRemittanceOfAFundIgnoringInsufficientFundsWritesTheCheck()
+        Dim Tag As String = "TAG" & Guid.NewGuid.ToString("N").Substring(0, 6)
+        Dim Fund As FinancialEntity = OpenSite.OpenEntity("TF" & Tag, FinancialEntity.EntityGroupEnum.SiteFund, 0)
+        Fund.IgnoreNSFCheckDisburse = True
+        Fund.DBUpdate()
+        Globals.GlobalSettings.LoadSiteFunds()
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("R" & Tag, FinancialEntity.EntityGroupEnum.Resident, 1000)
+        ' As on a site with no remittance yet (another remittance today would leave Save hidden).
+        Dim SavedLast As Date = Globals.GlobalSettings.UserOptions.LastTagRemittance
+        Globals.GlobalSettings.UserOptions.LastTagRemittance = #1/1/1900#
+        Dim Window As New ScreenEntries
+        Try
+            Dim Messages As New List(Of String)
+            Window.OnDialog = ResidentBillingScreenTests.SaveDialog(Of frmTagEdit)(Sub(f)
+                                                                                       MainWindowTests.Find(Of Button)(f, "cmdCreateNewTag").PerformClick()
+                                                                                       MainWindowTests.Find(Of Control)(f, "txtName").Text = Tag
+                                                                                       MainWindowTests.Find(Of Control)(f, "lblCheckPaidTo").Text = "COUNTY TREASURER"
+                                                                                       MainWindowTests.Find(Of Control)(f, "lblCheckMemo").Text = "FEES"
+                                                                                   End Sub, Messages)
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Edit Tags"))
+            Dim Tags As New TagList
+            Tags.DBFind(TagList.DBFindEnum.ByName, Tag)
+            Dim TagID As Integer = CInt(Tags(0).TagID)
+
+            ' $4.00 billed to the fund under the tag; $3.00 of it then paid out by check.
+            Dim Screen As ucInmate = ResidentBillingScreenTests.OpenResidentScreen(Window)
+            GetType(ucInmate).GetMethod("UcInmateFindDropdown1_InmateSelected", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Screen, {Resident, True})
+            Window.OnDialog = ResidentBillingScreenTests.SaveDialog(Of frmInmateBill)(Sub(f)
+                                                                                          Dim Bill As ucBill = MainWindowTests.Find(Of ucBill)(f, "UcBill1")
+                                                                                          GetType(ucBill).GetMethod("ucPayAccount_AccountSelected", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Bill, {Fund, True})
+                                                                                          Dim Choice As ComboBox = MainWindowTests.Find(Of ComboBox)(Bill, "cmbTag")
+                                                                                          Choice.SelectedItem = Choice.Items.Cast(Of Infragistics.Win.ValueListItem).Single(Function(i) i.DataValue IsNot Nothing AndAlso CInt(DirectCast(i.DataValue, libLockdown.Tag).TagID) = TagID)
+                                                                                          f.Amount = 400
+                                                                                          f.Comment = "Copies"
+                                                                                      End Sub, Messages)
+            Window.Watch(Sub() ScreenEntries.ClickItem(Screen, MainWindowTests.Find(Of Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar)(Screen, "UltraExplorerBar1"), "Billing"))
+            Window.MainForm.DisplayStack.CloseScreen()
+            Assert.Empty(Messages)
+            Fund.CheckDisbursement(Globals.GlobalSettings.Database, Nothing, "REFUND", New Random().Next(100000, 900000), 300, "", False, True, Now, Now, "", 0, 0, OpenSite.Bank.BankAccountID, False)
+
+            Window.OnDialog = Function(f As Form) ResidentBillingScreenTests.AnswerYes(f, Messages)
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Tag Remittance"))
+            Dim Remit As Control = Window.TopScreen()
+            Window.Watch(Sub()
+                             Dim Funds As ComboBox = MainWindowTests.Find(Of ComboBox)(Remit, "cmbFunds")
+                             Funds.SelectedItem = Funds.Items.Cast(Of Infragistics.Win.ValueListItem).Single(Function(i) CLng(i.DataValue) = Fund.EntityID)
+                             MainWindowTests.Find(Of ComboBox)(Remit, "cmbQuarter").SelectedIndex = (Date.Today.Month - 1) \ 3
+                         End Sub)
+            Window.Watch(Sub() MainWindowTests.Find(Of Button)(Remit, "cmdSave").PerformClick())
+            Assert.Equal(Nothing, Window.TopScreen())
+
+            Dim Paid As New TransactionList
+            Paid.DBFind(True, TransactionList.DBFindEnum.LoadActiveValidTransactionsForSite, Fund.EntityID, Date.Today, Date.Today.AddDays(1))
+            Dim Details As New TransactionDetailList
+            Details.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionID, Paid.Cast(Of Transaction).Single(Function(t) t.Tag = TagID AndAlso t.Type = Transaction.TransactionType.BillPayment).TransactionID)
+            Paid.DBFind(True, TransactionList.DBFindEnum.TransactionByID, Details(0).RemittanceTransID)
+            Assert.Equal(400L, Paid(0).WriteAmount)
+        Finally
+            Window.Close()
+            Globals.GlobalSettings.UserOptions.LastTagRemittance = SavedLast
+        End Try
+    End Sub
+
 End Class
