@@ -106,6 +106,25 @@ Public Class OrderVerifyTests
     End Function
 
     ''' <summary>
+    ''' Verify Orders-Officer: Print clicked before any receipt is loaded prints nothing and the
+    ''' screen stays open.
+    ''' </summary>
+    <Fact>
+    Public Sub OfficerVerifyPrintBeforeAnyReceiptDoesNothing()
+        HaveInventoryLocation()
+        Dim Window As New ScreenEntries
+        Try
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Verify Orders-Officer"))
+            Dim Screen As ucOrderVerify = DirectCast(Window.TopScreen(), ucOrderVerify)
+            Window.Watch(Sub() CommissaryCycleTests.Handle(Screen, "cmdPrint_Click"))
+            Assert.Same(Screen, Window.TopScreen())
+        Finally
+            CommissaryCycleTests.CloseScreens(Window)
+            Window.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' On a warehouse: a customer's order file in the TF layout (two residents, written as the
     ''' site's invoice export writes them), taken from the customer's import folder by the service's
     ''' automatic order import, becomes a posted order at the customer's prices that holds both
