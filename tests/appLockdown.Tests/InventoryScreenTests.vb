@@ -220,6 +220,35 @@ Public Class InventoryScreenTests
     End Sub
 
     ''' <summary>
+    ''' Inventory › Adjustments › New, Vendor Returns, 3 pieces of a product with 10 on hand at the
+    ''' location, saved: 3 go back to the vendor and 7 stay on hand.
+    ''' </summary>
+    <Fact>
+    Public Sub AVendorReturnTakesTheReturnedPiecesOffTheStock()
+        Dim Name As String = "RET" & Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+        Dim Comb As Product = NewProduct("COMB " & Name)
+        Dim Location As FinancialEntity = Stock("Store " & Name, {Comb}, {10})
+        Dim Window As New ScreenEntries
+        Try
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "InventoryAdjust"))
+            Window.Watch(Sub() CommissaryCycleTests.Handle(Window.TopScreen(), "cmdNew_Click"))
+            Dim Screen As ucINVAdjustmentEdit = DirectCast(Window.TopScreen(), ucINVAdjustmentEdit)
+            Dim Locations As Infragistics.Win.UltraWinEditors.UltraComboEditor = MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(Screen, "cmbInventoryLocations")
+            Locations.SelectedIndex = Enumerable.Range(0, Locations.Items.Count).First(Function(i) CType(Locations.Items(i).DataValue, FinancialEntity).EntityID = Location.EntityID)
+            Window.Watch(Sub() CommissaryCycleTests.Handle(Screen, "timLoadGrid_Tick"))
+            Dim Reasons As Infragistics.Win.UltraWinEditors.UltraComboEditor = MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(Screen, "cmbReason")
+            Reasons.SelectedIndex = Enumerable.Range(0, Reasons.Items.Count).First(Function(i) Reasons.Items(i).DisplayText = "Vendor Returns")
+            CommissaryCycleTests.Rows(Screen, "gridDetails").Single(Function(r) CInt(r.Cells("ProductID").Value) = Comb.ProductID).Cells("PieceAdjustQty").Value = 3
+            Window.Watch(Sub() CommissaryCycleTests.Handle(Screen, "cmdSave_Click"))
+            Dim Accounts As New AccountList
+            Accounts.DBFindInventoryAccounts(True, 0, 0)
+            Assert.Equal(7, Comb.GetQtyAvailable(Accounts, Location, Now, True))
+        Finally
+            Window.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Inventory › Adjustments › View of an adjustment whose product was deactivated since: the
     ''' report lists the product by its description.
     ''' </summary>
