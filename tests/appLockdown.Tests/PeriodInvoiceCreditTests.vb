@@ -56,4 +56,36 @@ Public Class PeriodInvoiceCreditTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Period Invoices › Advanced, every customer checked: a click on Select All clears the box and
+    ''' every customer, a second click checks them all again.
+    ''' </summary>
+    <Fact>
+    Public Sub SelectAllChecksAndClearsEveryCustomer()
+        Dim Name As String = "SEL" & Guid.NewGuid.ToString("N").Substring(0, 6)
+        Dim Customer As FinancialEntity = OpenSite.OpenEntity(Name, FinancialEntity.EntityGroupEnum.Customer, 0)
+        Dim Prices As New PriceList With {.Name = Name, .MarkupMethod = PriceList.MarkupMethodEnum.Manual, .IsActive = True}
+        Prices.DBNew()
+        Dim Detail As New CustomerDetail With {.EntityID = Customer.EntityID, .PriceListID = Prices.PriceListID}
+        Detail.DBNew()
+        Dim Window As New ScreenEntries
+        Try
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Period Invoices"))
+            Dim Screen As Control = Window.TopScreen()
+            CommissaryCycleTests.Handle(Screen, "lblAdvanced_Click")
+            Dim SelectAll As CheckBox = MainWindowTests.Find(Of CheckBox)(Screen, "chkSelectAll")
+            Dim List As CheckedListBox = MainWindowTests.Find(Of CheckedListBox)(Screen, "clbCustomers")
+            Dim Checked As New List(Of Integer)
+            For i As Integer = 1 To 2
+                ' The box's own click: it toggles, then raises Click.
+                GetType(CheckBox).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(SelectAll, {EventArgs.Empty})
+                Checked.Add(List.CheckedItems.Count)
+            Next
+            Assert.Equal({0, List.Items.Count}, Checked.ToArray)
+        Finally
+            CommissaryCycleTests.CloseScreens(Window)
+            Window.Close()
+        End Try
+    End Sub
+
 End Class
