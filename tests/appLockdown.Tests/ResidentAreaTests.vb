@@ -511,4 +511,31 @@ Public Class ResidentAreaTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Residents › Property viewing one group's assigned items: New, cancelled twice, leaves the
+    ''' view on that group's assigned items.
+    ''' </summary>
+    <Fact>
+    Public Sub ThePropertyScreenKeepsItsViewAcrossNew()
+        Dim Locations As New FinancialEntityList
+        Locations.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory)
+        If Locations.Count = 0 Then OpenSite.OpenEntity("Property Room", FinancialEntity.EntityGroupEnum.Inventory, 0)
+        Dim Group As PropertyGroup = NewGroup()
+        Dim Window As New ScreenEntries
+        Try
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Property"))
+            Dim Screen As ucResidentProperty = Assert.IsType(Of ucResidentProperty)(Window.TopScreen())
+            Dim View As Control = MainWindowTests.Find(Of Control)(Screen, "lblView")
+            View.ContextMenu.MenuItems(0).PerformClick()
+            View.ContextMenu.MenuItems.Cast(Of MenuItem).Single(Function(m) m.Text = Group.GroupName).PerformClick()
+            ' Each New reloads the list with the view the menu holds; the dialog is closed unsaved.
+            For i As Integer = 1 To 2
+                Window.Watch(Sub() MainWindowTests.Find(Of Button)(Screen, "cmdNew").PerformClick())
+            Next
+            Assert.Equal("View: Assigned " & Group.GroupName, View.Text)
+        Finally
+            Window.Close()
+        End Try
+    End Sub
+
 End Class
