@@ -538,4 +538,38 @@ Public Class ResidentAreaTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Property Reports on a site whose inventory locations are all closed: View shows the Active
+    ''' Property report of a group.
+    ''' </summary>
+    <Fact>
+    Public Sub PropertyReportsViewWithNoActiveLocation()
+        Dim Locations As New FinancialEntityList
+        Locations.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Inventory)
+        Dim Closed As List(Of FinancialEntity) = Locations.Cast(Of FinancialEntity).Where(Function(l) l.IsActive).ToList
+        For Each Location As FinancialEntity In Closed
+            Location.IsActive = False
+            Location.DBUpdate()
+        Next
+        Dim Group As PropertyGroup = NewGroup()
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Try
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "PropertyReports"))
+            Dim Reports As Control = Window.TopScreen()
+            Dim Groups As Infragistics.Win.UltraWinEditors.UltraComboEditor = MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(Reports, "cmbGroups")
+            Groups.SelectedIndex = Enumerable.Range(0, Groups.Items.Count).First(Function(i) Groups.Items(i).DisplayText = Group.GroupName)
+            MainWindowTests.Find(Of CheckBox)(Reports, "chkActiveProperty").Checked = True
+            Dim Text As String = Viewed(Window, Sub() MainWindowTests.Find(Of Button)(Reports, "cmdView").PerformClick(), Seen)
+            Assert.True(Text.Contains("Active Property"), Text & " " & String.Join("; ", Seen))
+            Assert.Empty(Seen)
+        Finally
+            Window.Close()
+            For Each Location As FinancialEntity In Closed
+                Location.IsActive = True
+                Location.DBUpdate()
+            Next
+        End Try
+    End Sub
+
 End Class
