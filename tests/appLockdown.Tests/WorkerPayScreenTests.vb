@@ -137,4 +137,44 @@ Public Class WorkerPayScreenTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A pay grade, its job and a resident all made after the kiosk opened are found in the
+    ''' database on their scans: the resident is checked in and shown working.
+    ''' </summary>
+    <Fact>
+    Public Sub TheJobAssignmentKioskChecksInAResidentToAPayGradeMadeAfterItOpened()
+        Dim Kiosk As New frmJobAssignmentKioskMain
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Window.OnDialog = ReportScreenTests.Record(Seen)
+        Try
+            Window.Watch(AddressOf Kiosk.Show)
+            Dim Job As ResidentWorkerJob = New ResidentWorkerJobList().NewResidentWorkerJob
+            Job.Name = "BAKERY"
+            Job.IsActive = True
+            Job.FacilityID = Globals.GlobalSettings.CurrentFacility.FacilityID
+            Job.DBNew()
+            Dim Grade As JobPayGrade = New JobPayGradesList().NewJobPayGrades
+            Grade.JobID = Job.ResidentWorkerJobID
+            Grade.Name = "BAKER"
+            Grade.IsActive = True
+            Grade.DBNew()
+            Dim Newcomer As FinancialEntity = OpenSite.OpenEntity(New Random().Next(10000000, 99999999).ToString, FinancialEntity.EntityGroupEnum.Resident, 0)
+
+            Dim Box As TextBox = MainWindowTests.Find(Of TextBox)(Kiosk, "txtBarcode")
+            For Each Scan As String In {"PG" & Grade.PayGradeID, Newcomer.ResidentIDString}
+                Box.Text = Scan
+                Window.Watch(Sub() GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Box, {New KeyPressEventArgs(ChrW(Keys.Enter))}))
+            Next
+            Assert.Empty(Seen)
+            Dim Grid As UltraGrid = MainWindowTests.Find(Of UltraGrid)(Kiosk, "gridJobs")
+            Dim Shown As UltraGridRow = Enumerable.Range(0, Grid.Rows.Count).Select(Function(i) Grid.Rows(i)).Single(Function(r) CInt(r.Cells("EntityID").Value) = Newcomer.EntityID)
+            Assert.False(Shown.Hidden)
+            Assert.Equal("Working", CStr(Shown.Cells("JobStatus").Value))
+        Finally
+            Kiosk.Dispose()
+            Window.Close()
+        End Try
+    End Sub
+
 End Class
