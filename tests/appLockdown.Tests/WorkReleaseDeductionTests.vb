@@ -89,6 +89,43 @@ Public Class WorkReleaseDeductionTests
     End Sub
 
     ''' <summary>
+    ''' With deductions on, Work Release › Pay Checks counts the weeks of the resident's checked
+    ''' sign-outs: a Tuesday before New Year and the Friday after it are one week.
+    ''' </summary>
+    <Fact>
+    Public Sub APayCheckCountsSignoutsAroundNewYearAsOneWeek()
+        Dim Employer As FinancialEntity = OpenSite.OpenEntity("EMP" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Employer, 0)
+        Dim Detail As CustomerDetail = New CustomerDetailList().NewCustomerDetail
+        Detail.EntityID = Employer.EntityID
+        Detail.DBNew(Nothing)
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("WRW" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 0)
+        For Each Day As Date In {#12/30/2025#, #1/2/2026#}
+            Dim Signout As WorkSignouts = New WorkSignoutsList().NewWorkSignouts
+            Signout.EntityID = Resident.EntityID
+            Signout.EmployerEntityID = Employer.EntityID
+            Signout.DateOut = Day.AddHours(8)
+            Signout.DateIn = Day.AddHours(16)
+            Signout.UserID = Globals.GlobalSettings.CurrentUser.UserID
+            Signout.DBNew()
+        Next
+        Globals.GlobalSettings.UserOptions.WorkReleaseDeductionsEnabled = True
+        Dim Window As New ScreenEntries
+        Dim Messages As New List(Of String)
+        Try
+            Window.OnDialog = ReportScreenTests.Record(Messages)
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "WRPayments"))
+            Dim Screen As ucWorkReleasePayment = DirectCast(Window.TopScreen(), ucWorkReleasePayment)
+            Window.Watch(Sub() GetType(ucWorkReleasePayment).GetMethod("UcAccountFind1_AccountSelected", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Screen, {Resident, True}))
+            Assert.Empty(Messages)
+            Assert.Equal(2, MainWindowTests.Find(Of UltraGrid)(Screen, "gridResidents").Rows.Count)
+            Assert.Equal(1, CInt(MainWindowTests.Find(Of ucIntegerEdit)(Screen, "nmHoursWorked").Value))
+        Finally
+            Globals.GlobalSettings.UserOptions.WorkReleaseDeductionsEnabled = False
+            Window.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' An employer opened from Work Release › Employers and saved keeps the deduction interval
     ''' stored on its detail.
     ''' </summary>
