@@ -189,6 +189,21 @@ Public Class AdminOptionsToolsTests
     End Sub
 
     ''' <summary>
+    ''' SQL Browser runs a filtered update whose WHERE begins a new line of the query box.
+    ''' </summary>
+    <Fact>
+    Public Sub SqlBrowserRunsAFilteredUpdateWrittenOnTwoLines()
+        Dim Entity As FinancialEntity = OpenSite.OpenEntity("SQL" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 0)
+        InAdminOptions(Sub(d)
+                           ClickOnItsTab(d, "lblSQLBrowser")
+                           Dim Browser As Control = TFGlobals.MainForm.Controls.Find("MainPanel", True).Single().Controls.OfType(Of ucSQLBrowser).Single()
+                           Browser.Controls.Find("txtQuery", True).Single().Text = "UPDATE Entities SET Comment = 'TWO LINES'" & vbCrLf & "WHERE EntityID = " & Entity.EntityID
+                           DirectCast(Browser.Controls.Find("cmdQuery", True).Single(), Button).PerformClick()
+                       End Sub, Answers("Yes", "TURTLE"))
+        Assert.Equal("TWO LINES", CStr(Globals.GlobalSettings.Database.SQLScalar("SELECT Comment FROM Entities WHERE EntityID = @ID", {New System.Data.SqlClient.SqlParameter("@ID", Entity.EntityID)})))
+    End Sub
+
+    ''' <summary>
     ''' Receipt View, behind its access code, makes a site's WarehouseReceipts view over the
     ''' customers of the site chosen in the active sites list; on another site than that one the
     ''' view is still there for the program's next connection, after the tool is closed (the SQL
