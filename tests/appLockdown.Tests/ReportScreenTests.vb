@@ -32,6 +32,26 @@ Public Class ReportScreenTests
                End Function
     End Function
 
+    ''' <summary>
+    ''' Per Diem Invoicing on a site whose customers are all closed, so none is offered: View runs
+    ''' no report and the screen stays open.
+    ''' </summary>
+    <Fact>
+    Public Sub PerDiemViewWithNoCustomerToPickRunsNothing()
+        ResidentScreenTests.OnANewSite("PER DIEM SITE", Sub()
+                                                            Globals.GlobalSettings.Database.SQLNonQuery("UPDATE Entities SET IsActive = 0 WHERE EntityGroup = @Group", False, New ArrayList From {New System.Data.SqlClient.SqlParameter("@Group", CInt(FinancialEntity.EntityGroupEnum.Customer))})
+                                                            Dim Window As New ScreenEntries
+                                                            Try
+                                                                Window.Watch(Sub() ClickMenu(Window.MainForm, "PerDiemInvoicing"))
+                                                                Dim Screen As ucPerDiemReports = DirectCast(Window.TopScreen(), ucPerDiemReports)
+                                                                Window.Watch(Sub() MainWindowTests.Find(Of Button)(Screen, "cmdView").PerformClick())
+                                                                Assert.Same(Screen, Window.TopScreen())
+                                                            Finally
+                                                                Window.Close()
+                                                            End Try
+                                                        End Sub)
+    End Sub
+
     <Fact>
     Public Sub ReportScreensViewTheirReportsInTheViewer()
         Dim Window As New ScreenEntries
