@@ -182,4 +182,57 @@ Public Class SettlementScreenTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' With savings accounts switched off, two residents load with Select All already ticked, one
+    ''' banking $22.00 with the To account, the other saving $8.40 there: the settlement total is
+    ''' the $22.00 the grid shows, not the hidden savings with it.
+    ''' </summary>
+    <Fact>
+    Public Sub HiddenSavingsAddNothingToTheSettlementTotal()
+        Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 6)
+        Dim Bank As Integer = CInt(Globals.GlobalSettings.CashDrawer.BankAccountID)
+        Dim Target As BankAccount = New BankAccountList().NewBankAccount
+        Target.AccountName = "HIDDEN " & Tag
+        Target.DBNew()
+        Globals.GlobalSettings.LoadBankAccounts()
+        Dim Residents As FinancialEntity() = {OpenSite.OpenEntity("STH" & Tag, FinancialEntity.EntityGroupEnum.Resident, 2200), OpenSite.OpenEntity("STI" & Tag, FinancialEntity.EntityGroupEnum.Resident, 1840)}
+        Residents(1).TransferToSavings(Globals.GlobalSettings.Database, Nothing, 840, "SAVINGS", False, Now, Now, "", 0, 0, Bank, False, ResidentBalanceType.ResidentBalanceTypeEnum.Savings)
+        Residents(0).PrimaryBankAccountID = Target.BankAccountID
+        Residents(1).PrimarySavingsBankAccountID = Target.BankAccountID
+        For Each r As FinancialEntity In Residents
+            r.DBUpdate()
+        Next
+        Dim Options As UserOptions = Globals.GlobalSettings.UserOptions
+        Dim SavedSweep As Long = Options.SweepEntityID
+        Dim SavedSavings As Boolean = Options.SavingsAccountsEnabled
+        Options.SweepEntityID = OpenSite.OpenEntity("STG" & Tag, FinancialEntity.EntityGroupEnum.SiteFund, 0).EntityID
+        Options.SavingsAccountsEnabled = False
+        Dim SavedCulture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Dim Window As New ScreenEntries
+        Try
+            Dim Seen As New List(Of String)
+            Window.OnDialog = ReportScreenTests.Record(Seen)
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Settlement"))
+            Dim Screen As ucSettlementCheck = DirectCast(Window.TopScreen(), ucSettlementCheck)
+            Window.Watch(Sub()
+                             For i As Integer = 1 To 10
+                                 Application.DoEvents()
+                                 Threading.Thread.Sleep(20)
+                             Next
+                             MainWindowTests.Find(Of CheckBox)(Screen, "chkSelectAll").Checked = True
+                             Dim ToBank As Infragistics.Win.UltraWinEditors.UltraComboEditor = MainWindowTests.Find(Of Infragistics.Win.UltraWinEditors.UltraComboEditor)(Screen, "cmbToBankAccount")
+                             ToBank.SelectedIndex = Enumerable.Range(0, ToBank.Items.Count).First(Function(i) CType(ToBank.Items(i).DataValue, BankAccount).BankAccountID = Target.BankAccountID)
+                             Screen.cmbToBankAccount_SelectionChanged(ToBank, EventArgs.Empty)
+                         End Sub)
+            Assert.Empty(Seen)
+            Assert.Equal(MoneyFormat(2200), MainWindowTests.Find(Of Control)(Screen, "lblDepositAmount").Text)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = SavedCulture
+            Options.SweepEntityID = SavedSweep
+            Options.SavingsAccountsEnabled = SavedSavings
+            Window.Close()
+        End Try
+    End Sub
+
 End Class
