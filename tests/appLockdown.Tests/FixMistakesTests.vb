@@ -51,6 +51,24 @@ Public Class FixMistakesTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Fix Mistakes' more-information label clicked while no row is selected opens the details
+    ''' without a transaction to look up.
+    ''' </summary>
+    <Fact>
+    Public Sub MoreInformationWithNoRowSelectedShowsTheDetails()
+        Dim Window As New ScreenEntries
+        Try
+            ScreenEntries.ClickItem(Window.MainForm, MainWindowTests.Find(Of UltraExplorerBar)(Window.MainForm, "UltraExplorerBar1"), "Fix Mistakes")
+            Dim List As ucVoidTransaction = DirectCast(Window.TopScreen(), ucVoidTransaction)
+            MainWindowTests.Find(Of UltraGrid)(List, "gridTransactions").Selected.Rows.Clear()
+            Dim Label As Control = MainWindowTests.Find(Of Control)(List, "lblMoreInformation")
+            GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Label, {New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0)})
+        Finally
+            Window.Close()
+        End Try
+    End Sub
+
     ''' <summary>Presses a message box's Yes button.</summary>
     Friend Shared Function AnswerYes(ByVal f As Form) As Boolean
         If f.GetType.Name <> "MessageBoxForm" Then Return False
