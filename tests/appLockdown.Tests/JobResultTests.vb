@@ -391,4 +391,39 @@ Public Class JobResultTests
         Assert.Equal(4000L, CLng(Checks.Cast(Of Transaction).Single().WriteAmount))
     End Sub
 
+    <Fact>
+    Public Sub ReleaseGroupWhoseSavingsDrawerIsGoneSaysSoAndLeavesTheResidentOpen()
+        Dim Tag As String = Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+        Dim Fund As FinancialEntity = OpenSite.OpenEntity("GRS" & Tag, FinancialEntity.EntityGroupEnum.SiteFund, 0)
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("RGS" & Tag, FinancialEntity.EntityGroupEnum.Resident, 1500)
+        Dim SavedFund As Long = Globals.GlobalSettings.UserOptions.ReleaseGroupFundEntityID
+        Dim SavedDrawer As Long = Globals.GlobalSettings.UserOptions.SavingsCashDrawerID
+        Globals.GlobalSettings.UserOptions.ReleaseGroupFundEntityID = Fund.EntityID
+        ' The savings drawer option names a drawer that no longer exists.
+        Globals.GlobalSettings.UserOptions.SavingsCashDrawerID = 999999
+        Dim Window As New ScreenEntries
+        Dim Seen As New List(Of String)
+        Window.OnDialog = ReportScreenTests.Record(Seen)
+        Try
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Release Group"))
+            Dim Screen As ucReleaseGroup2 = DirectCast(Window.TopScreen(), ucReleaseGroup2)
+            Handler(Screen, "UcAccountFind1_AccountSelected", {Resident, True})
+            Dim Check As ucCheck = MainWindowTests.Find(Of ucCheck)(Screen, "UcCheck1")
+            Check.PayTo = "County Court " & Tag
+            Check.CheckNumber = New Random().Next(100000, 900000)
+            Check.Amount = 1500
+            Check.PrintCheck = False
+            Window.Watch(Sub() Handler(Screen, "cmdRelease_Click"))
+            Assert.Contains("MessageBoxForm [Could not find savings cash drawer.]", Seen)
+        Finally
+            Window.Close()
+            Globals.GlobalSettings.UserOptions.ReleaseGroupFundEntityID = SavedFund
+            Globals.GlobalSettings.UserOptions.SavingsCashDrawerID = SavedDrawer
+        End Try
+        Dim Found As New FinancialEntityList
+        Found.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, Resident.EntityID)
+        Assert.True(Found.Item(0).IsActive)
+        Assert.Equal(1500L, CLng(Found.Item(0).GetPrimaryAccountBalance(OpenSite.Bank.BankAccountID)))
+    End Sub
+
 End Class
