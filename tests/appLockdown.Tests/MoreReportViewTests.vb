@@ -133,4 +133,34 @@ Public Class MoreReportViewTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub AllRepeatBillsSummaryListsABillWhoseFundAndUserAreGone()
+        Dim Name As String = "RPT" & Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+        Dim Bills As New SavedTransactionList
+        Dim Bill As SavedTransaction = Bills.NewSavedTransaction
+        Bill.Name = Name
+        ' The fund the bill pays and the user it was kept for are no longer on file.
+        Bill.EntityID = 999999999
+        Bill.UserID = 999999
+        Bill.Amount = 1250
+        Bills.DBUpdate()
+        Dim Window As New ScreenEntries
+        Try
+            Window.Watch(Sub() ReportScreenTests.ClickMenu(Window.MainForm, "Fund Reports"))
+            Dim Screen As Control = Window.TopScreen()
+            For Each Box As CheckBox In ReportScreenViewTests.Boxes(Screen)
+                Box.Checked = Box.Name = "chkAllRepeatBillsSummary"
+            Next
+            Window.Watch(Sub() MainWindowTests.Find(Of Button)(Screen, "cmdView").PerformClick())
+            Dim Summary As ucAllRepeatBillsSummary = Assert.IsType(Of ucAllRepeatBillsSummary)(Window.TopScreen())
+            Dim Value As Object = Nothing
+            For Each Row As Infragistics.Win.UltraWinGrid.UltraGridRow In MainWindowTests.Find(Of Infragistics.Win.UltraWinGrid.UltraGrid)(Summary, "gridRepeatBills").Rows
+                If CStr(Row.Cells("Name").Value) = Name Then Value = Row.Cells("Value").Value
+            Next
+            Assert.Equal(12.5D, CDec(Value))
+        Finally
+            Window.Close()
+        End Try
+    End Sub
+
 End Class
