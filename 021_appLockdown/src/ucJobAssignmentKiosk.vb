@@ -356,8 +356,8 @@ Public Class ucJobAssignmentKiosk
                             If FEList.Count > 0 AndAlso FEList(0).IsActive Then
                                 'Resident was not cached but was located on the DB
                                 Resident = FEList(0)
-                                'Refresh the cache so the grid can show the resident.
-                                _Residents.DBFind(True, FinancialEntityList.DBFindEnum.EntityGroup, FinancialEntity.EntityGroupEnum.Resident, Nothing, False)
+                                'Add it to the cache so the grid can show the resident.
+                                _Residents.DBFind(False, FinancialEntityList.DBFindEnum.EntityID, Resident.EntityID)
                             Else
                                 'Resident is not found in the list of residents, or the resident is not active right now
                                 Throw New Exception("Could not locate the resident.")
