@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports Infragistics.Win.UltraWinTabControl
 
 ''' <summary>
-''' The tools of Program › Admin Options run to their result (issue 48), each clicked on the tab
+''' The tools of Program › Admin Options run to their result, each clicked on the tab
 ''' that shows it, as the user does, with the dialogs it opens answered.
 ''' </summary>
 <Collection("Program")>

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
-''' Banking and funds (issue 42): cash drawers counted on Banking › Cash Drawer and their counts
+''' Banking and funds: cash drawers counted on Banking › Cash Drawer and their counts
 ''' deposited by Make Deposit, petty cash counted, funds made on Edit Funds.
 ''' </summary>
 <Collection("Program")>

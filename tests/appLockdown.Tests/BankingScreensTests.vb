@@ -1,5 +1,5 @@
 ''' <summary>
-''' The banking, funds and financial entries of the main window (issue 14): each opens its screen
+''' The banking, funds and financial entries of the main window: each opens its screen
 ''' or dialog.
 ''' </summary>
 <Collection("Program")>

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
-''' A bank statement reconciled on the check register (issue 14): the checks ticked on the
+''' A bank statement reconciled on the check register: the checks ticked on the
 ''' statement are saved cleared on it, the others stay outstanding.
 ''' </summary>
 <Collection("Program")>

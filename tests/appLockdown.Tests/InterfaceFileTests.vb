@@ -1,8 +1,8 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Imports and exports of the Import/Export menu run with files in the layout their code reads
-''' (issue 44): NetData and Prinebex resident imports, the collection agency debt export.
+''' Imports and exports of the Import/Export menu run with files in the layout their code reads:
+''' NetData and Prinebex resident imports, the collection agency debt export.
 ''' </summary>
 <Collection("Program")>
 Public Class InterfaceFileTests

@@ -3,7 +3,7 @@ Imports Infragistics.Win.UltraWinToolbars
 
 ''' <summary>
 ''' The options dialogs and the security around them, opened from the main window's Program menu
-''' (issue 15): the user options and the admin options with their tabs filled, an option saved on the
+''': the user options and the admin options with their tabs filled, an option saved on the
 ''' form and read back by UserOptions, and the administrator's right that guards the options.
 ''' </summary>
 <Collection("Program")>

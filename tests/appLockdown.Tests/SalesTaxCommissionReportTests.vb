@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' The sales tax and commission reports of a fund's sales (issue 48): Funds › Reports › Product
+''' The sales tax and commission reports of a fund's sales: Funds › Reports › Product
 ''' Sales Tax and Orders › Reports › Commission Details, after a resident's order was posted.
 ''' </summary>
 <Collection("Program")>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The options form's check boxes that govern other options (issue 15): opened from the main
+''' The options form's check boxes that govern other options: opened from the main
 ''' window's Program menu, each switch enables or disables the options that depend on it.
 ''' </summary>
 <Collection("Program")>
