@@ -744,12 +744,12 @@ Public Class Posting
                                     Dim ilist As New InvoiceDetailList()
                                     ilist.DBFind(False, InvoiceDetailList.DBFindEnum.ByInvoiceID, i.InvoiceID)
                                     For Each invdet As InvoiceDetail In ilist
-                                        Dim invdezzc As FinancialEntity = fes.Find(invdet.OrderEntityID)
+                                        Dim orderentity As FinancialEntity = fes.Find(invdet.OrderEntityID)
                                         ' A detail is reset only when its resident GUID, web flag
                                         ' and funding entity all match the reported failure. Its
                                         ' shipped quantity is cleared before FinalizeInvoice
                                         ' below.
-                                        If Not invdezzc Is Nothing AndAlso invdezzc.GUIDRef = failure.ResidentGuid AndAlso invdet.IsWebOrder = failure.IsWebOrder AndAlso invdet.RemoteEntityID = failure.FundingEntityID Then
+                                        If Not orderentity Is Nothing AndAlso orderentity.GUIDRef = failure.ResidentGuid AndAlso invdet.IsWebOrder = failure.IsWebOrder AndAlso invdet.RemoteEntityID = failure.FundingEntityID Then
                                             'reset amt shipped
                                             invdet.ClearQuantityShipped()
                                             invdet.DBUpdate()
