@@ -130,11 +130,11 @@ Public Class PRITANIXTransactionList
 #Region "Proprietary Methods"
     Public Function GetAccountBalance(ByVal Account As String) As Integer
         Dim nBalance As Integer
-        Dim nlvt As PRITANIXTransaction
+        Dim Trans As PRITANIXTransaction
 
-        For Each nlvt In Me
-            If nlvt.DebitAccount = Account Then nBalance = nBalance + nlvt.WriteAmount
-            If nlvt.CreditAccount = Account Then nBalance = nBalance - nlvt.WriteAmount
+        For Each Trans In Me
+            If Trans.DebitAccount = Account Then nBalance = nBalance + Trans.WriteAmount
+            If Trans.CreditAccount = Account Then nBalance = nBalance - Trans.WriteAmount
         Next
 
         Return nBalance
