@@ -123,9 +123,9 @@ Public Class RalvotecLocationInterface
 
     Private Function ParseRalvotecResidentLine(Line As String, LineNumber As Integer) As ImportLine
         Dim myprovider As New System.Globalization.DateTimeFormatInfo
-        Dim tdepdtstr1 As String
-        Dim tdepdtstr2 As String
-        Dim tdepdtstr3 As String
+        Dim tbirthdatestr As String
+        Dim tbookinstr As String
+        Dim treleasedatestr As String
 
         myprovider.ShortDatePattern = "yyyyMMdd"
 
@@ -149,23 +149,23 @@ Public Class RalvotecLocationInterface
         ParseRalvotecResidentLine.Race = Line.Substring(RalvotecLine.Race_Start, RalvotecLine.Race_Length)
         ParseRalvotecResidentLine.Gender = Line.Substring(RalvotecLine.Gender_Start, RalvotecLine.Gender_Length)
 
-        tdepdtstr1 = Line.Substring(RalvotecLine.Birthdate_Start, RalvotecLine.Birthdate_Length)
-        tdepdtstr2 = Line.Substring(RalvotecLine.Bookin_Start, RalvotecLine.Bookin_Length)
-        tdepdtstr3 = Line.Substring(RalvotecLine.ReleaseDate_Start, RalvotecLine.ReleaseDate_Length)
+        tbirthdatestr = Line.Substring(RalvotecLine.Birthdate_Start, RalvotecLine.Birthdate_Length)
+        tbookinstr = Line.Substring(RalvotecLine.Bookin_Start, RalvotecLine.Bookin_Length)
+        treleasedatestr = Line.Substring(RalvotecLine.ReleaseDate_Start, RalvotecLine.ReleaseDate_Length)
 
         ' An all-zero date is skipped and the field keeps Date's default value, which is then
         ' written to the account. A blank release date is also skipped. A blank birth or book-in
         ' date, or any malformed date, makes ParseExact throw.
-        If (tdepdtstr1.Length > 0) AndAlso (tdepdtstr1 <> "00000000") Then
-            ParseRalvotecResidentLine.Birthdate = Date.ParseExact(tdepdtstr1, "yyyyMMdd", myprovider)
+        If (tbirthdatestr.Length > 0) AndAlso (tbirthdatestr <> "00000000") Then
+            ParseRalvotecResidentLine.Birthdate = Date.ParseExact(tbirthdatestr, "yyyyMMdd", myprovider)
         End If
 
-        If (tdepdtstr2.Length > 0) AndAlso (tdepdtstr2 <> "00000000") Then
-            ParseRalvotecResidentLine.BookIn = Date.ParseExact(tdepdtstr2, "yyyyMMdd", myprovider)
+        If (tbookinstr.Length > 0) AndAlso (tbookinstr <> "00000000") Then
+            ParseRalvotecResidentLine.BookIn = Date.ParseExact(tbookinstr, "yyyyMMdd", myprovider)
         End If
 
-        If (tdepdtstr3.Trim().Length > 0) AndAlso (tdepdtstr3 <> "00000000") Then
-            ParseRalvotecResidentLine.ReleaseDate = Date.ParseExact(tdepdtstr3, "yyyyMMdd", myprovider)
+        If (treleasedatestr.Trim().Length > 0) AndAlso (treleasedatestr <> "00000000") Then
+            ParseRalvotecResidentLine.ReleaseDate = Date.ParseExact(treleasedatestr, "yyyyMMdd", myprovider)
         End If
 
     End Function
