@@ -120,7 +120,7 @@ Public Class AlvonexCyrelorExport
             Dim MiddleName As String = CurrentResident.MiddleName.PadRight(1, " ")
             ' Empty location parts still leave their separating spaces in the 19-character field.
             Dim Location As String = CurrentResident.Location1 & " " & CurrentResident.Location2 & " " & CurrentResident.Location3 & " " & CurrentResident.Location4
-            Location = CType(Location, String).PadRight(19, " "c)
+            Location = Location.PadRight(19, " "c)
             Dim Balance As Integer = CurrentResident.GetTotalBalance
             ' The balance is in cents, written with two decimals and no grouping, then
             ' zero-padded. For example, 12345 gives 0000123.45, and -12345 gives -000123.45.
