@@ -305,7 +305,7 @@ Public Class AutoTransaction
         Set(ByVal value As Integer)
             ' Zero and negative amounts are rejected at assignment, as well as again in Validate.
             If value > 0 Then
-                _row.Amount = CInt(value)
+                _row.Amount = value
             Else
                 Throw New ArgumentException("Amount must be greater than zero.")
             End If
