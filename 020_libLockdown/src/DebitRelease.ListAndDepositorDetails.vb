@@ -368,7 +368,7 @@ Public Class DebitReleaseList
             Dim oDR As dsDebitReleases.DebitReleasesRow
             ' Removes only the first row whose DebitReleaseID matches.
             For Each oDR In _table.Rows
-                If CType(oDR, dsDebitReleases.DebitReleasesRow).DebitReleaseID = value.DebitReleaseID Then
+                If oDR.DebitReleaseID = value.DebitReleaseID Then
                     _table.Rows.Remove(oDR)
                     Return True
                 End If
