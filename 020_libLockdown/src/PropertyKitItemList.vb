@@ -327,7 +327,7 @@ Public Class PropertyKitItemList
 
             ' Only the first row with a matching ID is removed. No match leaves the table
             ' unchanged.
-            If rowSite.PropertyKitItemID = CType(value, PropertyKitItem).PropertyKitItemID Then
+            If rowSite.PropertyKitItemID = value.PropertyKitItemID Then
                 ' Rows.Remove drops the row instead of marking it Deleted, so a later adapter
                 ' update does not delete it in the database. Exit For is needed because the
                 ' collection being looped over has just changed.

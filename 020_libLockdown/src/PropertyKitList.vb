@@ -242,7 +242,7 @@ Public Class PropertyKitList
         If _bFilterActive = True Then Throw New System.Exception("Remove attempted with filter active")
         For Each rowSite As dsPropertyKits.PropertyKitsRow In _table.Rows
 
-            If rowSite.PropertyKitID = CType(value, PropertyKit).PropertyKitID Then
+            If rowSite.PropertyKitID = value.PropertyKitID Then
                 ' Rows.Remove drops the row rather than marking it Deleted, so no delete reaches
                 ' the database through an adapter. Return True leaves the loop over the changed
                 ' collection.
