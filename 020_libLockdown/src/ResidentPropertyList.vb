@@ -400,7 +400,7 @@ Public Class ResidentPropertyList
         Dim foundrows As dsResidentProperty.ResidentPropertyRow()
         ' Single quotes are doubled so that an item number containing a quote does not end the
         ' DataTable filter string early.
-        foundrows = _table.Select("ItemNumber = '" & ItemNumber.ToString.Replace("'", "''") & "'")
+        foundrows = _table.Select("ItemNumber = '" & ItemNumber.Replace("'", "''") & "'")
         If foundrows.GetUpperBound(0) > 0 Then
             Throw New System.Exception("Multiple Items found with the same identifiers.")
         End If
@@ -415,7 +415,7 @@ Public Class ResidentPropertyList
         Dim foundrows As dsResidentProperty.ResidentPropertyRow()
         ' Both values are compared as quoted text, and quotes in them are doubled for the filter
         ' expression.
-        foundrows = _table.Select("PropertyGroupID = '" & PropertyGroupID.ToString.Replace("'", "''") & "' AND ItemDescription = '" & ItemDescription.ToString.Replace("'", "''") & "'")
+        foundrows = _table.Select("PropertyGroupID = '" & PropertyGroupID.Replace("'", "''") & "' AND ItemDescription = '" & ItemDescription.Replace("'", "''") & "'")
         If foundrows.GetUpperBound(0) > 0 Then
             Throw New System.Exception("Multiple Items found with the same identifiers.")
         End If
