@@ -216,7 +216,7 @@ Public Class ResidentWorkerJobList
     Public Function Find(ByVal ItemNumber As String) As ResidentWorkerJob
         Dim rows() As dsResidentWorkerJob.ResidentWorkerJobRow
         ' Single quotes are doubled so the value stays one literal inside the Select expression.
-        rows = CType(_table.Select("ItemNumber = '" & ItemNumber.ToString.Replace("'", "''") & "'"), dsResidentWorkerJob.ResidentWorkerJobRow())
+        rows = CType(_table.Select("ItemNumber = '" & ItemNumber.Replace("'", "''") & "'"), dsResidentWorkerJob.ResidentWorkerJobRow())
         If rows.GetUpperBound(0) > 0 Then
             Throw New Exception("Multiple Items found with the same identifiers.")
         ElseIf rows.GetUpperBound(0) < 0 Then
