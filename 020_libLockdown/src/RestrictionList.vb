@@ -248,7 +248,7 @@ Public Class RestrictionList
         Dim arr() As clDatabase.dsRestrictions.RestrictionsRow
         ' The name is trimmed and single quotes are doubled, so a name containing an apostrophe is
         ' read as part of the text inside the quoted filter literal.
-        arr = DirectCast(_table.Select("Name = '" & RestrictionName.ToString.Trim.Replace("'", "''") & "'"), clDatabase.dsRestrictions.RestrictionsRow())
+        arr = DirectCast(_table.Select("Name = '" & RestrictionName.Trim.Replace("'", "''") & "'"), clDatabase.dsRestrictions.RestrictionsRow())
         If (arr.GetUpperBound(0) > 0) Then Throw New System.Exception("Multiple restrictions found with the same identifiers.")
         If (arr.GetUpperBound(0) < 0) Then Return Nothing
         Return New Restriction(arr(0))
