@@ -51,7 +51,7 @@ Public Class SelvinixPINImport
         Dim selstring As String = "SELECT IDN, PIN FROM INMATE_PIN WHERE IDN IS NOT NULL ORDER BY EntryDate"
 
 
-        cmd.CommandText = selstring.ToString
+        cmd.CommandText = selstring
         cmd.CommandType = CommandType.Text
         cmd.Connection = OCon
         Dim orv As OdbcDataReader = Nothing
