@@ -214,7 +214,7 @@ Public Class CashlessProductImport
                     If MaleRestriction Is Nothing Then
                         MaleRestriction = _FemaleRestrictionLimits.NewRestrictionLimit
                         MaleRestriction.QtySingle = 0
-                        MaleRestriction.ProductID = CInt(P.ProductID)
+                        MaleRestriction.ProductID = P.ProductID
                         MaleRestriction.RestrictionID = GlobalSettings.UserOptions.CashlessFemaleRestriction
                         MaleRestriction.DBNew()
                     Else
@@ -240,7 +240,7 @@ Public Class CashlessProductImport
                     If FemaleRestriction Is Nothing Then
                         FemaleRestriction = _MaleRestrictionLimits.NewRestrictionLimit
                         FemaleRestriction.QtySingle = 0
-                        FemaleRestriction.ProductID = CInt(P.ProductID)
+                        FemaleRestriction.ProductID = P.ProductID
                         FemaleRestriction.RestrictionID = GlobalSettings.UserOptions.CashlessMaleRestriction
                         FemaleRestriction.DBNew()
                     Else
@@ -302,7 +302,7 @@ Public Class CashlessProductImport
                             ProductPrice = ProductPriceList.NewProductPrice
                             ProductPrice.IsActive = False
                             ProductPrice.PriceListID = P1.PriceListID
-                            ProductPrice.ProductID = CInt(P.ProductID)
+                            ProductPrice.ProductID = P.ProductID
                             ProductPrice.ResidentPrice = 0
                             ProductPrice.SitePrice = 0
                             ProductPrice.TaxRate = 0
