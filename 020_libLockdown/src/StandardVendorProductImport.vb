@@ -97,7 +97,7 @@ Public Class StandardVendorProductImport
 
             VendorProduct.EntityID = CInt(Vendor.EntityID)
             VendorProduct.SKU = Parse.SKU
-            VendorProduct.ProductID = CInt(Product.ProductID)
+            VendorProduct.ProductID = Product.ProductID
             VendorProduct.PurchaseUnit = ProductUnits.ProductUnitTypes.Unit_Case
             ' CInt throws on non-numeric text and rounds fractions, so "12.6" becomes 13.
             VendorProduct.SalePiecesPerUnit = CInt(Parse.UnitQty)
