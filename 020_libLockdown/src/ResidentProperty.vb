@@ -492,7 +492,7 @@ Public Class ResidentProperty
 	''' the primary resident restriction caps how many active items of the group a resident may hold.
 	''' </summary>
 	Public Function IsAssignable(ByVal Resident As FinancialEntity, ByVal Qty As Integer, ByRef Errors As String) As Boolean
-		Dim RestrictionID As Integer = CInt(Globals.GlobalSettings.UserOptions.PrimaryResidentRestriction)
+		Dim RestrictionID As Integer = Globals.GlobalSettings.UserOptions.PrimaryResidentRestriction
 		If Resident Is Nothing OrElse RestrictionID <= 0 Then Return True
 		Dim Limits As New RestrictionLimitList
 		Limits.DBFind(RestrictionLimitList.DBFindEnum.ByRestrictionID, RestrictionID)
