@@ -187,7 +187,7 @@ Public Class SouthernSoftwareResidentSyncIO
                 ' New residents are opened with the admit kit options. Existing ones are saved and
                 ' reopened if closed, which reactivates a returning inmate's account.
                 If TargetResident.IsNew Then
-                    TargetResident.OpenEntity(GlobalSettings.Database, 0, Transaction.AddTypeEnum.Import, "", CBool(GlobalSettings.UserOptions.AdmitKitEnabled), Date.Now, Date.Now, "", 0, 0, CBool(GlobalSettings.UserOptions.SecondAdmitKitEnabled))
+                    TargetResident.OpenEntity(GlobalSettings.Database, 0, Transaction.AddTypeEnum.Import, "", GlobalSettings.UserOptions.AdmitKitEnabled, Date.Now, Date.Now, "", 0, 0, GlobalSettings.UserOptions.SecondAdmitKitEnabled)
                 Else
                     TargetResident.DBUpdate()
                     If TargetResident.IsActive = False Then
