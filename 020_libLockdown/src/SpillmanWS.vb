@@ -479,7 +479,7 @@ Public Class SpillmanWS
                     Inmate = DirectCast(_Inmates.Item(data.InmateID.Trim), SpillmanWS.Resident)
                 End If
                 If (data.BirthDate > "1/1/1800") Then
-                    If CDate(Inmate.BirthDate) <> data.BirthDate Then
+                    If Inmate.BirthDate <> data.BirthDate Then
                         Inmate.BirthDate = data.BirthDate
                     End If
                 End If
