@@ -1066,7 +1066,7 @@ Public Class RestrictionRule
         Dim ResidentIndigent As Boolean = False
 
         'Because this is expensive, only load this if the rules demand it
-        If _row.IndigentStatus <> 0 Then
+        If _row.IndigentStatus <> IndigentStatusOptions.Any Then
             ResidentIndigent = Resident.IsIndigent(DateNow)
         End If
 
@@ -1199,18 +1199,18 @@ Public Class RestrictionRule
         End If
 
         'Is the Resident Active?
-        If IsMatch AndAlso _row.ResidentIsActive <> 0 Then
-            If _row.ResidentIsActive = 1 And Not Resident.IsActive Then
+        If IsMatch AndAlso _row.ResidentIsActive <> IsActiveOptions.Any Then
+            If _row.ResidentIsActive = IsActiveOptions.Active And Not Resident.IsActive Then
                 IsMatch = False
-            ElseIf _row.ResidentIsActive = 2 And Resident.IsActive Then
+            ElseIf _row.ResidentIsActive = IsActiveOptions.Closed And Resident.IsActive Then
                 IsMatch = False
             End If
         End If
         'Indigent status
-        If IsMatch AndAlso _row.IndigentStatus <> 0 Then
-            If _row.IndigentStatus = 1 And Not ResidentIsIndigent Then
+        If IsMatch AndAlso _row.IndigentStatus <> IndigentStatusOptions.Any Then
+            If _row.IndigentStatus = IndigentStatusOptions.Indigent And Not ResidentIsIndigent Then
                 IsMatch = False
-            ElseIf _row.IndigentStatus = 2 And ResidentIsIndigent Then
+            ElseIf _row.IndigentStatus = IndigentStatusOptions.NonIndigent And ResidentIsIndigent Then
                 IsMatch = False
             End If
         End If
