@@ -65,7 +65,7 @@ Public Class DailyMaintence
                         Results &= ProcessPaymentPlans()
                         ' The weekly debt export runs only with export format 3 and debt
                         ' transfer export both on.
-                        If GlobalSettings.UserOptions.DebtExportFormat = 3 AndAlso GlobalSettings.UserOptions.DebtTransferExportEnabled Then
+                        If GlobalSettings.UserOptions.DebtExportFormat = modMisc.DebtExportFormat.PMJ AndAlso GlobalSettings.UserOptions.DebtTransferExportEnabled Then
                             Results &= PayMyJailerExport()
                         End If
                         Results &= ProcessSpillmanImport()
