@@ -1068,7 +1068,7 @@ Public Class DailyMaintence
             ftl.DBFind(True, FileTransferList.DBFindEnum.All, 0)
             For idx = ftl.Count - 1 To 0 Step -1
                 ' Type 0 entries and transfers still in progress are kept.
-                If ftl.Item(idx).Type <> 0 And ftl.Item(idx).Type <> FileTransfer.FileTransferType.Transferring Then
+                If ftl.Item(idx).Type <> FileTransfer.FileTransferType.Pending And ftl.Item(idx).Type <> FileTransfer.FileTransferType.Transferring Then
                     ftl.Item(idx).Delete()
                     ftl.Item(idx).DBUpdate()
                 End If
