@@ -38,7 +38,7 @@ Partial Public Class DebitCardsTokenizedMock
 
         ' A DebitCardLibrary of 1 selects Rapid. Every other value, including 0, falls through to
         ' Caldenex.
-        If GlobalSettings.UserOptions.DebitCardLibrary = 1 Then
+        If GlobalSettings.UserOptions.DebitCardLibrary = libDebitCards.ModGeneral.DebitLibrary.Rapid Then
             Return RapidMock.AccountInquiry(RequestInfo)
         End If
 
@@ -65,7 +65,7 @@ Partial Public Class DebitCardsTokenizedMock
         Formatted = Formatted AndAlso RequestInfo.Zip IsNot Nothing
         If Not Formatted Then Throw New Exception("Tokenized debit service; activate and load format is incorrect")
 
-        If GlobalSettings.UserOptions.DebitCardLibrary = 1 Then
+        If GlobalSettings.UserOptions.DebitCardLibrary = libDebitCards.ModGeneral.DebitLibrary.Rapid Then
             Return RapidMock.ActivateAndLoad(RequestInfo)
         End If
 
@@ -79,7 +79,7 @@ Partial Public Class DebitCardsTokenizedMock
         Formatted = Formatted AndAlso RequestInfo.ResidentGUID IsNot Nothing AndAlso RequestInfo.ResidentGUID <> ""
         If Not Formatted Then Throw New Exception("Tokenized debit service; unload for void format is incorrect")
 
-        If GlobalSettings.UserOptions.DebitCardLibrary = 1 Then
+        If GlobalSettings.UserOptions.DebitCardLibrary = libDebitCards.ModGeneral.DebitLibrary.Rapid Then
             Return RapidMock.UnloadCard(RequestInfo)
         End If
 
@@ -93,7 +93,7 @@ Partial Public Class DebitCardsTokenizedMock
         Formatted = Formatted AndAlso CDate(RequestInfo.SinceDate) > #1/1/1900#
         If Not Formatted Then Throw New Exception("Tokenized debit service; get batches format is incorrect")
 
-        If GlobalSettings.UserOptions.DebitCardLibrary = 1 Then
+        If GlobalSettings.UserOptions.DebitCardLibrary = libDebitCards.ModGeneral.DebitLibrary.Rapid Then
             Return RapidMock.GetBatches(RequestInfo)
         End If
 
@@ -110,7 +110,7 @@ Partial Public Class DebitCardsTokenizedMock
         Formatted = Formatted AndAlso RequestInfo.ResidentGUID IsNot Nothing AndAlso RequestInfo.ResidentGUID <> ""
         If Not Formatted Then Throw New Exception("Tokenized debit service; load format is incorrect")
 
-        If GlobalSettings.UserOptions.DebitCardLibrary = 1 Then
+        If GlobalSettings.UserOptions.DebitCardLibrary = libDebitCards.ModGeneral.DebitLibrary.Rapid Then
             Return RapidMock.Load(RequestInfo)
         End If
 
@@ -122,7 +122,7 @@ Partial Public Class DebitCardsTokenizedMock
         Formatted = Formatted AndAlso RequestInfo.ProxyCardName IsNot Nothing AndAlso RequestInfo.ProxyCardName <> ""
         If Not Formatted Then Throw New Exception("Tokenized debit service; WorkReleaseGraduate format is incorrect")
 
-        If GlobalSettings.UserOptions.DebitCardLibrary = 1 Then
+        If GlobalSettings.UserOptions.DebitCardLibrary = libDebitCards.ModGeneral.DebitLibrary.Rapid Then
             Return RapidMock.WorkReleaseGraduate(RequestInfo)
         End If
 
@@ -147,7 +147,7 @@ Partial Public Class DebitCardsTokenizedMock
         Formatted = Formatted AndAlso Not String.IsNullOrWhiteSpace(RequestInfo.SSN)
         If Not Formatted Then Throw New Exception("Tokenized debit service; RegisterPerDiemCard format is incorrect")
 
-        If GlobalSettings.UserOptions.DebitCardLibrary = 1 Then
+        If GlobalSettings.UserOptions.DebitCardLibrary = libDebitCards.ModGeneral.DebitLibrary.Rapid Then
             Return RapidMock.RegisterPerDiemCard(RequestInfo)
         End If
 
@@ -170,7 +170,7 @@ Partial Public Class DebitCardsTokenizedMock
         Formatted = Formatted AndAlso Not String.IsNullOrWhiteSpace(RequestInfo.SSN)
         If Not Formatted Then Throw New Exception("Tokenized debit service; RegisterDirectDepositCard format is incorrect")
 
-        If GlobalSettings.UserOptions.DebitCardLibrary = 1 Then
+        If GlobalSettings.UserOptions.DebitCardLibrary = libDebitCards.ModGeneral.DebitLibrary.Rapid Then
             Return RapidMock.RegisterDirectDepositCard(RequestInfo)
         End If
 
@@ -196,7 +196,7 @@ Partial Public Class DebitCardsTokenizedMock
         Formatted = Formatted AndAlso RequestInfo.Zip IsNot Nothing
         If Not Formatted Then Throw New Exception("Tokenized debit service; SetPINAndLoad format is incorrect")
 
-        If GlobalSettings.UserOptions.DebitCardLibrary = 1 Then
+        If GlobalSettings.UserOptions.DebitCardLibrary = libDebitCards.ModGeneral.DebitLibrary.Rapid Then
             Return RapidMock.SetPINAndLoad(RequestInfo)
         End If
 
