@@ -509,7 +509,7 @@ Partial Public Class DatabaseUpgrade
         ' Only DebitCardLibrary 0 gets the CaldenexReleaseVerbiage text. Every other value sets the
         ' generic ReleaseVerbiage. As in the check printing step, the priority is set before the
         ' text is stored.
-        If GlobalSettings.UserOptions.DebitCardLibrary = 0 Then
+        If GlobalSettings.UserOptions.DebitCardLibrary = libDebitCards.ModGeneral.DebitLibrary.Caldenex Then
             Dim mystring As String = "I hereby authorize and request the return of my funds on the Caldenex Prestige Prepaid Mastercard and confirm receipt of the Cardholder Agreement.  I understand the Card is active and there may be fees associated with the use of the Card. Those fees are listed in the Cardholder Agreement. I further understand that I may choose not to use the card and can request a check be mailed to me in accordance with the terms set forth in the Cardholder Agreement." & vbCrLf & vbCrLf &
                 "There is no purchase price for the prepaid Card. This Card is active and ready for use.  No fee was charged for activating the Card. By accepting and using this card, I acknowledge that I authorized and requested the return of my funds on this Caldenex Prestige Prepaid Mastercard. I further understand that I may choose not to use the card and can request a check be mailed to me in accordance with the terms set forth in this Cardholder Agreement."
 
