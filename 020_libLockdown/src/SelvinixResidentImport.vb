@@ -479,8 +479,7 @@ Public Class SelvinixResidentImport
 
         Finally
             LogToLog4Net("Records Deleted", EventLogType.Debug, New LogWrapper(Me.GetType))
-            ' 0 is ConnectionState.Closed.
-            If OdbcConn IsNot Nothing AndAlso OdbcConn.State <> 0 Then OdbcConn.Close()
+            If OdbcConn IsNot Nothing AndAlso OdbcConn.State <> ConnectionState.Closed Then OdbcConn.Close()
             LogToLog4Net("Connection Closed", EventLogType.Debug, New LogWrapper(Me.GetType))
         End Try
 
