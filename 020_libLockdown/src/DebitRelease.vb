@@ -53,8 +53,7 @@ Public Class DebitRelease
         _row.CardHash = ""
         _row.LoadTransactionGUID = ""
         _row.ReleaseToContactID = 0
-        ' 0 is ReleaseTypes.Release, so new rows default to a plain release.
-        _row.ReleaseType = 0
+        _row.ReleaseType = ReleaseTypes.Release
 
         ds.DebitReleases.AddDebitReleasesRow(_row)
     End Sub

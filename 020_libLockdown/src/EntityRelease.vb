@@ -65,8 +65,7 @@ Public Class EntityRelease
         Me._Baserow = _row
         ' Set the NewData defaults
         _row.EntityID = 0
-        ' 0 is ReleaseSteps.Created.
-        _row.ReleaseStep = 0
+        _row.ReleaseStep = ReleaseSteps.Created
         _row.LastUpdated = #1/1/1900#
         ' Station and user are read from GlobalSettings when the object is created, not when it is
         ' saved.

@@ -79,8 +79,7 @@ Public Class EntityReleaseAction
         _row.DataValue1 = String.Empty
         _row.DataValue2 = String.Empty
         _row.IsProcessed = False
-        ' 0 is ProcessTypes.Unkown.
-        _row.ProcessType = 0
+        _row.ProcessType = ProcessTypes.Unkown
         _row.DataType = String.Empty
         ' Add the new row to the table
         ds.EntityReleaseActions.AddEntityReleaseActionsRow(_row)
