@@ -36,8 +36,7 @@ Public Class BankAccount
         _row.LedgerReference = 0
         _row.AllowedUserID = 0
         _row.InterestFundID = 0
-        ' 1 is Absolute in InterestDistributionMethods, where Donation is 0.
-        _row.InterestDistributionType = 1 'Absolute
+        _row.InterestDistributionType = InterestDistributionMethods.Absolute
         _row.InterestDonationFundID = 0
         _row.ACHOnly = False
         _row.Routing = String.Empty

@@ -94,7 +94,7 @@ Public Class Contact
         _row.Email = ""
         _row.WebSite = ""
         _row.IMAddress = ""
-        _row.Type = 0 'ContactType.Unspecified
+        _row.Type = ContactType.Unspecified
         _row.IsActive = True
         _row.SupervisorName = ""
         _row.Income = 0
