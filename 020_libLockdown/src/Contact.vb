@@ -572,9 +572,7 @@ Public Class Contact
     Public Function DisplayHomeAddress() As String
         ' Unlike the Display methods, empty parts are not skipped. With every field empty the
         ' result is a CRLF followed by two spaces.
-        Dim retValue As String = Me.HomeStreet & Chr(13) & Chr(10) & Me.HomeCity & " " & Me.HomeState & " " & Me.HomeZIP
-
-        Return retValue
+        Return Me.HomeStreet & Chr(13) & Chr(10) & Me.HomeCity & " " & Me.HomeState & " " & Me.HomeZIP
     End Function
 
     Public Function GetContactInfo(ByVal IncludeName As Boolean) As String
