@@ -221,8 +221,7 @@ Inherits TableCollectionBase(Of CreditReason)
     ''' rows come back raw, not wrapped.
     ''' </summary>
     Public Function SelectRows(ByVal SelectCriteria As String) As dsCreditReasons.CreditReasonsRow()
-        Dim dr As dsCreditReasons.CreditReasonsRow() = _table.Select(SelectCriteria)
-        Return dr
+        Return _table.Select(SelectCriteria)
     End Function
 
     Public Enum IDListTypeEnum
