@@ -1005,14 +1005,14 @@ Public Class ServiceWrappers
   ''' Only the encoder differs.
   ''' </summary>
   Private Shared Function MakeCustomBinding() As CustomBinding
-    Dim binaryMessageElement As TextMessageEncodingBindingElement = New TextMessageEncodingBindingElement
-    binaryMessageElement.MaxReadPoolSize = 64
-    binaryMessageElement.MaxWritePoolSize = 16
-    binaryMessageElement.ReaderQuotas.MaxDepth = 32
-    binaryMessageElement.ReaderQuotas.MaxStringContentLength = 8192
-    binaryMessageElement.ReaderQuotas.MaxArrayLength = 16384
-    binaryMessageElement.ReaderQuotas.MaxBytesPerRead = 4096
-    binaryMessageElement.ReaderQuotas.MaxNameTableCharCount = 16384
+    Dim textMessageElement As TextMessageEncodingBindingElement = New TextMessageEncodingBindingElement
+    textMessageElement.MaxReadPoolSize = 64
+    textMessageElement.MaxWritePoolSize = 16
+    textMessageElement.ReaderQuotas.MaxDepth = 32
+    textMessageElement.ReaderQuotas.MaxStringContentLength = 8192
+    textMessageElement.ReaderQuotas.MaxArrayLength = 16384
+    textMessageElement.ReaderQuotas.MaxBytesPerRead = 4096
+    textMessageElement.ReaderQuotas.MaxNameTableCharCount = 16384
     ' Create a transport element.
     Dim httpsBindingElement As HttpsTransportBindingElement = New HttpsTransportBindingElement
     httpsBindingElement.ManualAddressing = False
@@ -1034,7 +1034,7 @@ Public Class ServiceWrappers
     httpsBindingElement.UseDefaultWebProxy = True
     httpsBindingElement.RequireClientCertificate = False
     Dim elements As BindingElementCollection = New BindingElementCollection
-    elements.Add(binaryMessageElement)
+    elements.Add(textMessageElement)
     elements.Add(httpsBindingElement)
     Dim binding As CustomBinding = New CustomBinding(elements)
     Return binding
