@@ -129,7 +129,6 @@ Public Class ServiceWrappers
   Private Shared _DebitTimeMocks As ArrayList
 
   Public Shared Function GetServiceMocks() As IDebitTimeMock()
-    Dim Ret() As IDebitTimeMock
     Dim MyMocks As New ArrayList
     MyMocks.Add(KioskServiceMock)
     MyMocks.Add(LanvaVioMock)
@@ -156,8 +155,7 @@ Public Class ServiceWrappers
     MyMocks.Add(TALSALIAServiceMock)
     MyMocks.Add(LockdownTransferMock)
     MyMocks.Add(EdovoServiceMock)
-    Ret = CType(MyMocks.ToArray(GetType(IDebitTimeMock)), IDebitTimeMock())
-    Return Ret
+    Return CType(MyMocks.ToArray(GetType(IDebitTimeMock)), IDebitTimeMock())
   End Function
 
   ''' <summary>
@@ -1036,8 +1034,7 @@ Public Class ServiceWrappers
     Dim elements As BindingElementCollection = New BindingElementCollection
     elements.Add(textMessageElement)
     elements.Add(httpsBindingElement)
-    Dim binding As CustomBinding = New CustomBinding(elements)
-    Return binding
+    Return New CustomBinding(elements)
   End Function
 
   Public Shared Function GetCSGDebitService() As ICSGDebitService
