@@ -141,7 +141,6 @@ Public Class SharedDocumentList
         If _bFilterActive Then
             Throw New Exception("Remove attempted with filter active")
         End If
-        Dim retval As Boolean
         Dim rows As List(Of dsSharedDocuments.SharedDocumentsRow) = New List(Of dsSharedDocuments.SharedDocumentsRow)
 
         For Each row As dsSharedDocuments.SharedDocumentsRow In _table.Rows
@@ -156,8 +155,7 @@ Public Class SharedDocumentList
                          _table.Rows.Remove(row)
                      End Sub)
 
-        retval = rows.Count > 0
-        Return retval
+        Return rows.Count > 0
     End Function
 
 
