@@ -155,9 +155,7 @@ Public Class Preorder
 
 	Public ReadOnly Property Product As Product
 		Get
-			Dim p As Product
-			p = Globals.GlobalSettings.AllProducts.Find(ProductList.FindEnum.ByProductID, _row.ProductID)
-			Return p
+			Return Globals.GlobalSettings.AllProducts.Find(ProductList.FindEnum.ByProductID, _row.ProductID)
 		End Get
 	End Property
 
