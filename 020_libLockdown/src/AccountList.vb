@@ -1191,7 +1191,7 @@ Public Class AccountList
 
             c.Parameters.Add(New SqlClient.SqlParameter("@AccountNumber", AccountNumber))
 
-            Dim daz As SqlClient.SqlCommand = CType(da.SelectCommand, SqlClient.SqlCommand)
+            Dim SavedCommand As SqlClient.SqlCommand = CType(da.SelectCommand, SqlClient.SqlCommand)
             ' Put the original command back right after Fill. The adapter comes from the
             ' shared TableAdapters and serves every other query on Accounts, so leaving c in
             ' place would change what those queries select.
@@ -1199,7 +1199,7 @@ Public Class AccountList
             Try
                 da.Fill(_ds)
             Finally
-                da.SelectCommand = daz
+                da.SelectCommand = SavedCommand
             End Try
 
         Else
