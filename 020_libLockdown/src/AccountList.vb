@@ -1183,9 +1183,9 @@ Public Class AccountList
             If Entity Is Nothing Then
                 ' The condition is appended to the adapter's own select text, so that text
                 ' must not carry a WHERE clause of its own.
-                c.CommandText = da.SelectCommand.CommandText.ToString & " WHERE (AccountNumber = @AccountNumber)"
+                c.CommandText = da.SelectCommand.CommandText & " WHERE (AccountNumber = @AccountNumber)"
             Else
-                c.CommandText = da.SelectCommand.CommandText.ToString & " WHERE (EntityID = @EntityID) AND (AccountNumber = @AccountNumber)"
+                c.CommandText = da.SelectCommand.CommandText & " WHERE (EntityID = @EntityID) AND (AccountNumber = @AccountNumber)"
                 c.Parameters.Add(New SqlClient.SqlParameter("@EntityID", Entity.EntityID))
             End If
 
