@@ -157,7 +157,7 @@ Public Class PickRightExport
                     Details.Append("P")
                     Details.Append(CStr(UnitOfWork).PadRight(6))
                     If upcl.Count > 0 Then
-                        Details.Append(upcl(0).UPC.ToString.PadRight(20).Substring(0, 20))
+                        Details.Append(upcl(0).UPC.PadRight(20).Substring(0, 20))
                     Else
                         Details.Append("".PadRight(20))
                     End If
@@ -217,7 +217,7 @@ Public Class PickRightExport
                     Details.Append(CStr(GlobalSettings.AllProducts.Find(ProductList.FindEnum.ByProductID, pr.ProductID).LastPurchaseDate.ToString("yyyyMMdd")).PadRight(10))
                     Details.Append(RCDetail.ResidentPrice.ToString.PadRight(5))
                     If upcl.Count > 0 Then
-                        Details.Append(upcl(0).UPC.ToString.PadRight(20).Substring(0, 20))
+                        Details.Append(upcl(0).UPC.PadRight(20).Substring(0, 20))
                     Else
                         Details.Append("".PadRight(20))
                     End If
