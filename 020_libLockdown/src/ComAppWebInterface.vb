@@ -35,7 +35,7 @@ Public Class ComAppWebInterface
         EntityObject.Location2 = Entity.Location2
         EntityObject.Location3 = Entity.Location3
         EntityObject.Location4 = Entity.Location4
-        EntityObject.PhonePIN = CInt(Entity.PhonePassword)
+        EntityObject.PhonePIN = Entity.PhonePassword
         EntityObject.PhonePINSpecified = True
         EntityObject.IsActive = Entity.IsActive
         Return EntityObject
