@@ -34,8 +34,8 @@ Public Class PINResetExport : Inherits TFFileFromString
         Next
         'Lastly... Write the file if something is in the string builder.
         If _FileContents.ToString.Length > 0 Then
-            Dim resMarketSteam As IO.Stream = Nothing
-            ExportFile(resMarketSteam)
+            Dim ExportStream As IO.Stream = Nothing
+            ExportFile(ExportStream)
         End If
     End Sub
 
