@@ -234,7 +234,7 @@ Partial Public Class FinancialEntity
 					Dim aip As InventoryProduct
 					aip = aipl.NewInventoryProduct()
 					aip.InventoryID = CInt(EntityID)
-					aip.ProductID = CInt(ap.ProductID)
+					aip.ProductID = ap.ProductID
 					aip.DBUpdate()
 				Next
 

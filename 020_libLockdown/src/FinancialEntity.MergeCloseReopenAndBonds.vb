@@ -226,7 +226,7 @@ Partial Public Class FinancialEntity
                                 ' The new bill carries the same outstanding amount that was
                                 ' written off, so the total debt moves unchanged to the surviving
                                 ' resident.
-                                .NonTaxableAmount = CInt(TankWriteoffAmount) 'invoice as credit (positive) / Charge Positive
+                                .NonTaxableAmount = TankWriteoffAmount 'invoice as credit (positive) / Charge Positive
                                 .Comment = "DEBT TRANSFER FROM " & Me.DisplayName & System.Environment.NewLine & debttrans.CommentOrig
                                 .Type = debttrans.BillType
                                 ' Transferred debts are billed to the current cash drawer's bank

@@ -232,7 +232,7 @@ Partial Public Class FinancialEntity
                         ' Group releases hang off the group's parent transaction so the group
                         ' total can be built from them.
                         If Type = ResidentReleaseType.GroupReleaseCheck Or Type = ResidentReleaseType.GroupReleaseCash Or Type = ResidentReleaseType.GroupReleaseNoDisburse Or Type = ResidentReleaseType.GroupReleaseACH Then
-                            oRelTrans.ParentTransactionID = CInt(ParentTrans)
+                            oRelTrans.ParentTransactionID = ParentTrans
                         End If
                         oRelTrans.DBNew()
 
