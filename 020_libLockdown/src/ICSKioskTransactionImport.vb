@@ -40,7 +40,7 @@ Public Class ICSKioskTransactionImport
 			_KioskFund = Fundlist(0)
 		End If
 
-		XMLContent &= Line.ToString & vbNewLine
+		XMLContent &= Line & vbNewLine
 
 		' The header is written only on the first call, because later calls find the output
 		' non-empty.
