@@ -47,7 +47,7 @@ Public Class LanrerelOHInmateInterface
     ''' </summary>
     Protected Overrides Function ProcessImportLine(ByVal Line As String, ByVal LineNumber As Integer) As String
 
-        XMLContent += Line.ToString & vbCrLf
+        XMLContent += Line & vbCrLf
 
     End Function
 
@@ -96,7 +96,7 @@ Public Class LanrerelOHInmateInterface
 
                     InmateLine.SocialSecurityID = ""
 
-                    Dim InnerText As String = DetailNode.InnerText.ToString.Trim
+                    Dim InnerText As String = DetailNode.InnerText.Trim
 
                     For Each Attribute As XmlAttribute In DetailNode.Attributes
 
