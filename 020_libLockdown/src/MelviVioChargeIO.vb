@@ -13,7 +13,7 @@ Public Class MelviVioChargeIO
     Protected Overrides Function ProcessImportLine(ByVal Line As String, ByVal LineNumber As Integer) As String
         ' All lines are joined into one string and parsed in AfterImport. Bare ampersands are
         ' replaced so LoadXml does not reject them, so text values carry "and" instead of "&".
-        XMLContent &= Line.ToString.Replace("&", "and") & vbNewLine
+        XMLContent &= Line.Replace("&", "and") & vbNewLine
     End Function
     ''' <summary>
     ''' Each child of the first NewDataSet element is one charge row. Resident fields repeat on
