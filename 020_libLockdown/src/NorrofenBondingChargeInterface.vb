@@ -47,7 +47,7 @@ Public Class NorrofenBondingChargeInterface
     ''' the whole file.
     ''' </summary>
     Protected Overrides Function ProcessImportLine(ByVal Line As String, ByVal LineNumber As Integer) As String
-        XMLContent &= Line.ToString & vbNewLine
+        XMLContent &= Line & vbNewLine
     End Function
     Private Sub ParseXMLLine()
         Dim xDoc As New XmlDocument
