@@ -344,7 +344,7 @@ Partial Public Class FinancialEntity
                     If Gender.ToUpper = "M" OrElse Gender.ToUpper = "F" Then
                         If Gender <> Me.Gender Then
                             IsDifferent = True
-                            Debug.WriteLine("Resident was not equivalent due to the 'Gender' field:  " & Gender.ToString & " is not equal to " & Me.Gender.ToString & ".")
+                            Debug.WriteLine("Resident was not equivalent due to the 'Gender' field:  " & Gender & " is not equal to " & Me.Gender & ".")
                         End If
                     End If
                 End If
@@ -359,7 +359,7 @@ Partial Public Class FinancialEntity
                     ' Unlike the other text fields, the DOC number is compared without trimming.
                     If DOCNumber <> DocNumberValue Then
                         IsDifferent = True
-                        Debug.WriteLine("Resident was not equivalent due to the 'DocNumber' field:  " & DocNumberValue.ToString & " is not equal to " & DOCNumber.ToString & ".")
+                        Debug.WriteLine("Resident was not equivalent due to the 'DocNumber' field:  " & DocNumberValue & " is not equal to " & DOCNumber & ".")
                     End If
                 End If
 
