@@ -206,16 +206,14 @@ Public Class ILEADSBalanceConversion
     ''' and its result is ignored.
     ''' </summary>
     Protected Function AfterImport() As String
-        Dim strReturn As String = Nothing
-        Return strReturn
+        Return Nothing
     End Function
 
     ''' <summary>
     ''' Hook that runs inside the transaction before the first row. Its result is ignored.
     ''' </summary>
     Protected Function BeforeImport() As String
-        Dim strReturn As String = Nothing
-        Return strReturn
+        Return Nothing
     End Function
 #End Region
 End Class
