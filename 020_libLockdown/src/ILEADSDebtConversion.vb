@@ -175,8 +175,7 @@ Public Class ILEADSDebtConversion
     End Function
 
     Protected Function AfterImport() As String
-        Dim strReturn As String = Nothing
-        Return strReturn
+        Return Nothing
     End Function
 
     Protected Function BeforeImport() As String
@@ -187,8 +186,7 @@ Public Class ILEADSDebtConversion
         _Funds.DBFind(False, FinancialEntityList.DBFindEnum.NameActiveOnly, "Admin", FinancialEntity.EntityGroupEnum.SiteFund)
         _Funds.DBFind(False, FinancialEntityList.DBFindEnum.NameActiveOnly, "Commissary", FinancialEntity.EntityGroupEnum.SiteFund)
         _Funds.DBFind(False, FinancialEntityList.DBFindEnum.NameActiveOnly, "Reba", FinancialEntity.EntityGroupEnum.SiteFund)
-        Dim strReturn As String = Nothing
-        Return strReturn
+        Return Nothing
     End Function
 #End Region
 End Class
