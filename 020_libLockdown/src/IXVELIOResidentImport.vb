@@ -154,7 +154,7 @@ Public Class IXVELIOResidentImport
             ' year, so a birthday of 7 March 1985 gives "03" & "85" = "0385".
             If Resident.PhonePassword = 0 Then
                 If IsDate(Parseline.DateofBirth) Then
-                    Resident.PhonePassword = (Resident.Birthday.Month.ToString.PadLeft(2, "0"c) & Resident.Birthday.ToString("yy")).ToString
+                    Resident.PhonePassword = Resident.Birthday.Month.ToString.PadLeft(2, "0"c) & Resident.Birthday.ToString("yy")
                 End If
             End If
             ' New residents are opened with a zero amount as an import, using the admit kit
