@@ -304,7 +304,7 @@ Public Class JailTrackerImport
 
                         ' The PIN is the birthday as MMDD, so 7 March gives 0307. A birthday that
                         ' failed to parse is 1 January 1900 and gives no PIN.
-                        F.PhonePassword = (F.Birthday.Month.ToString.PadLeft(2, "0"c) & F.Birthday.Day.ToString.PadLeft(2, "0"c)).ToString
+                        F.PhonePassword = F.Birthday.Month.ToString.PadLeft(2, "0"c) & F.Birthday.Day.ToString.PadLeft(2, "0"c)
 
                     End If
 
