@@ -676,18 +676,18 @@ Partial Public Class FinancialEntity
         Try
             If Me.EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then
                 Dim export As New GTLVACIPhoneTime
-                Dim success As Integer
+                Dim result As Integer
 
                 If IsNew OrElse _Reopened Then
-                    success = GTLVACIPhoneTime.CreateInmate(Me, SiteNumber).AddInmateResult
+                    result = GTLVACIPhoneTime.CreateInmate(Me, SiteNumber).AddInmateResult
                 Else
-                    success = GTLVACIPhoneTime.UpdateInmate(Me, SiteNumber).ChangeInmateResult
+                    result = GTLVACIPhoneTime.UpdateInmate(Me, SiteNumber).ChangeInmateResult
                 End If
 
                 ' A result of 0 is success, which matches the check on GetInmateInfoResult.
                 ' Any positive code throws so the catch queues a retry. The retry is always
                 ' typed as a create, even when an update failed.
-                If success > 0 Then Throw New Exception
+                If result > 0 Then Throw New Exception
 
             End If
 
