@@ -340,7 +340,7 @@ Partial Public Class FinancialEntity
                     Dim DisplayBookingID As Boolean = False
                     If EntityGroup = EntityGroupEnum.Resident AndAlso GlobalSettings.UserOptions.DisplayBookingID AndAlso GlobalSettings.UserOptions.RequireBookingID Then
                         DisplayBookingID = True
-                    ElseIf CBool(IsFeeEligible(T.SecEntityID, Me)) Then
+                    ElseIf IsFeeEligible(T.SecEntityID, Me) Then
                         DisplayBookingID = True
                     End If
 
@@ -519,7 +519,7 @@ Partial Public Class FinancialEntity
                 ' parent lets the fee pass the permission checks that need ParentTrans to be
                 ' Nothing. An exception from the fee bill reaches the Catch below and rolls this
                 ' bill back as well.
-                If (CBool(IsFeeEligible(T.SecEntityID, Me)) AndAlso GlobalSettings.UserOptions.MovePhoneTimeFees AndAlso GlobalSettings.UserOptions.ACHPhoneFeesFund > 0) AndAlso FeeOK Then
+                If (IsFeeEligible(T.SecEntityID, Me) AndAlso GlobalSettings.UserOptions.MovePhoneTimeFees AndAlso GlobalSettings.UserOptions.ACHPhoneFeesFund > 0) AndAlso FeeOK Then
 
                     FundEntity = GlobalSettings.SiteFunds.Find(CLng(GlobalSettings.UserOptions.ACHPhoneFeesFund))
                     PayToEntity.BillInternal(T, FundEntity, CLng(GlobalSettings.UserOptions.CysariaDebitTimeFeeAmount), "Fee Transfer for Trans: " & T.TransactionID, Transaction.BillTypeEnum.PhoneTimeFee, FundEntity.PrimaryBankAccountID, 0, Date.Now, Date.Now, "", 0, 0, 0, True, 0, True,
