@@ -187,9 +187,7 @@ Public Class LockdownTransferWrapper
                                          , ByVal filename As String _
                                          , ByVal type As LockdownTransfer.ILockdownTransferBackupType _
                                          , ByVal backupStep As LockdownTransfer.ILockdownTransferBackupSteps) As LockdownTransfer.ILockdownTransferwsBackupUploadResponse Implements ILockdownTransferSvc.UploadLockdownBackup
-        Dim response As LockdownTransfer.ILockdownTransferwsBackupUploadResponse
-        response = WsClient.UploadLockdownBackup(Creds.EncryptedAnswer, Creds.EmailCode, ccCode, mStream, offset, streamHash, filename, type, backupStep)
-        Return response
+        Return WsClient.UploadLockdownBackup(Creds.EncryptedAnswer, Creds.EmailCode, ccCode, mStream, offset, streamHash, filename, type, backupStep)
     End Function
 
 #End Region
@@ -216,9 +214,7 @@ Public Class LockdownTransferWrapper
     End Function
 
     Public Function CreateAdminNotificationFromLockdown(ByVal notification As String) As LockdownTransfer.ILockdownTransferwsAuthenticatedResponse Implements ILockdownTransferSvc.CreateAdminNotificationFromLockdown
-        Dim response As LockdownTransfer.ILockdownTransferwsAuthenticatedResponse
-        response = WsClient.CreateAdminNotificationFromLockdown(Creds.EncryptedAnswer, Creds.EmailCode, notification)
-        Return response
+        Return WsClient.CreateAdminNotificationFromLockdown(Creds.EncryptedAnswer, Creds.EmailCode, notification)
     End Function
 
 #End Region
@@ -226,15 +222,11 @@ Public Class LockdownTransferWrapper
 #Region "Western Union"
 
     Public Function GetWesternUnionDeposits() As LockdownTransfer.ILockdownTransferwsWesternunionDepositResponse Implements ILockdownTransferSvc.GetWesternUnionDeposits
-        Dim response As LockdownTransfer.ILockdownTransferwsWesternunionDepositResponse
-        response = WsClient.GetWesternUnionDeposits(Creds.EncryptedAnswer, Creds.EmailCode)
-        Return response
+        Return WsClient.GetWesternUnionDeposits(Creds.EncryptedAnswer, Creds.EmailCode)
     End Function
 
     Public Function ConfirmWesternUnionDeposits(ByVal TransactionGUID As Guid) As LockdownTransfer.ILockdownTransferwsAuthenticatedResponse Implements ILockdownTransferSvc.ConfirmWesternUnionDeposits
-        Dim response As LockdownTransfer.ILockdownTransferwsAuthenticatedResponse
-        response = WsClient.ConfirmWesternUnionDeposits(Creds.EncryptedAnswer, Creds.EmailCode, TransactionGUID)
-        Return response
+        Return WsClient.ConfirmWesternUnionDeposits(Creds.EncryptedAnswer, Creds.EmailCode, TransactionGUID)
     End Function
 
 #End Region
@@ -242,27 +234,19 @@ Public Class LockdownTransferWrapper
 #Region "Transaction Pictures"
 
     Public Function CheckForTransactionPicturePreviews(ByVal TransactionGuid As Guid) As LockdownTransfer.ILockdownTransferwsTransactionPictureSizesResponse Implements ILockdownTransferSvc.CheckForTransactionPicturePreviews
-        Dim response As LockdownTransfer.ILockdownTransferwsTransactionPictureSizesResponse
-        response = WsClient.GetTransactionPicturePreviewSizes(Creds.EncryptedAnswer, Creds.EmailCode, TransactionGuid)
-        Return response
+        Return WsClient.GetTransactionPicturePreviewSizes(Creds.EncryptedAnswer, Creds.EmailCode, TransactionGuid)
     End Function
 
     Public Function CheckForTransactionPictures(ByVal TransactionGUid As Guid, Optional ByVal FileName As String = "") As LockdownTransfer.ILockdownTransferwsTransactionPictureSizesResponse Implements ILockdownTransferSvc.CheckForTransactionPictures
-        Dim response As LockdownTransfer.ILockdownTransferwsTransactionPictureSizesResponse
-        response = WsClient.GetTransactionPictureSizes(Creds.EncryptedAnswer, Creds.EmailCode, TransactionGUid, FileName)
-        Return response
+        Return WsClient.GetTransactionPictureSizes(Creds.EncryptedAnswer, Creds.EmailCode, TransactionGUid, FileName)
     End Function
 
     Public Function GetTransactionPicture(ByVal FileName As String, ByVal Offset As Long) As LockdownTransfer.ILockdownTransferwsGetTransactionPictureResponse Implements ILockdownTransferSvc.GetTransactionPicture
-        Dim response As LockdownTransfer.ILockdownTransferwsGetTransactionPictureResponse
-        response = WsClient.GetTransactionPicture(Creds.EncryptedAnswer, Creds.EmailCode, FileName, Offset)
-        Return response
+        Return WsClient.GetTransactionPicture(Creds.EncryptedAnswer, Creds.EmailCode, FileName, Offset)
     End Function
 
     Public Function GetTransactionPictureList(ByVal StartDate As DateTime, ByVal EndDate As DateTime) As LockdownTransfer.ILockdownTransferwsGetTransactionPictureListResponse Implements ILockdownTransferSvc.GetTransactionPictureList
-        Dim response As LockdownTransfer.ILockdownTransferwsGetTransactionPictureListResponse
-        response = WsClient.GetTransactionPictureList(Creds.EncryptedAnswer, Creds.EmailCode, StartDate, EndDate)
-        Return response
+        Return WsClient.GetTransactionPictureList(Creds.EncryptedAnswer, Creds.EmailCode, StartDate, EndDate)
     End Function
 
 #End Region
