@@ -106,7 +106,6 @@ Public Class HomeWAVInterface
             UseLocalFileDebitMock = False
         End If
 
-        Dim result As Integer
         Dim LatticeIDType As FinancialEntity.ResidentIDTypes = ResidentIDTypes.ResidentIDString
         ' The stored number is used only if it names a defined ResidentIDTypes member. Any
         ' other value keeps ResidentIDString.
@@ -114,8 +113,7 @@ Public Class HomeWAVInterface
         If [Enum].IsDefined(GetType(FinancialEntity.ResidentIDTypes), tmpLatticeIDType) Then
             LatticeIDType = CType(tmpLatticeIDType, FinancialEntity.ResidentIDTypes)
         End If
-        result = DebitInquiry(Entity, OrderID, GlobalSettings.UserOptions.CysariaWSUserID(""), GlobalSettings.UserOptions.CysariaWSUserKey(""), GlobalSettings.UserOptions.HomeWAVDebitWSProxyEndpoint(""), GlobalSettings.UserOptions.LockdownTransferAccessToken(""), GlobalSettings.UserOptions.EmailSiteCode(""), LatticeIDType)
-        Return result
+        Return DebitInquiry(Entity, OrderID, GlobalSettings.UserOptions.CysariaWSUserID(""), GlobalSettings.UserOptions.CysariaWSUserKey(""), GlobalSettings.UserOptions.HomeWAVDebitWSProxyEndpoint(""), GlobalSettings.UserOptions.LockdownTransferAccessToken(""), GlobalSettings.UserOptions.EmailSiteCode(""), LatticeIDType)
     End Function
 
     ''' <summary>
@@ -287,11 +285,9 @@ Public Class HomeWAVInterface
     End Sub
 
     Private Function GetBalance(ByVal Entity As FinancialEntity, ByVal PhoneOrderID As Boolean, ByVal LatticeType As FinancialEntity.ResidentIDTypes) As Integer
-        Dim Result As Integer
         ' Uses this instance's fields rather than user options, unlike the one-argument
         ' DebitInquiry.
-        Result = DebitInquiry(Entity, PhoneOrderID, HomeWAVUser, HomeWAVKey, ProxyEndpoint, LockdownTransferAccessToken, EmailSiteCode, LatticeType)
-        Return Result
+        Return DebitInquiry(Entity, PhoneOrderID, HomeWAVUser, HomeWAVKey, ProxyEndpoint, LockdownTransferAccessToken, EmailSiteCode, LatticeType)
     End Function
 
     Public Function DebitInquiry(ByVal Entity As FinancialEntity, ByVal PhoneOrderID As Boolean, ByVal Username As String, ByVal Password As String, ByVal Endpoint As String, ByVal LockdownTransferAccessToken As String, ByVal EmailSiteCode As Integer, ByVal LatticeType As FinancialEntity.ResidentIDTypes) As Integer
