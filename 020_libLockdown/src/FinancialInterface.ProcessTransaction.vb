@@ -774,9 +774,9 @@ Partial Public Class FinancialInterface
                                         ' Type 218 is sent only when a free-fee promotion
                                         ' option is on and the fee worked out to 0. Otherwise
                                         ' the type is 200.
-                                        .Type = 218
+                                        .Type = Globals.AlvoZaRemoteTransTypes.FreeDebitMovementPurchase
                                     Else
-                                        .Type = 200
+                                        .Type = Globals.AlvoZaRemoteTransTypes.LockdownPhoneDebitPayment
                                     End If
                                     .UserAgent = String.Empty
                                 End With
@@ -828,7 +828,7 @@ Partial Public Class FinancialInterface
                                     .PhoneAccount = String.Empty
                                     .RecipientGUID = primaryEntity.GUIDRef
                                     .TransactionGUID = Guid
-                                    .Type = 225
+                                    .Type = Globals.AlvoZaRemoteTransTypes.ACHGroupRelease
                                     .UserAgent = String.Empty
 
                                 End With
@@ -876,7 +876,7 @@ Partial Public Class FinancialInterface
                                     .PhoneAccount = String.Empty
                                     .RecipientGUID = primaryEntity.GUIDRef
                                     .TransactionGUID = Guid
-                                    .Type = 226
+                                    .Type = Globals.AlvoZaRemoteTransTypes.ACHGroupReleaseRefund
                                     .UserAgent = String.Empty
 
                                 End With
@@ -974,7 +974,7 @@ Partial Public Class FinancialInterface
                                     .TransactionGUID = Guid
                                     ' Refunds use type 201 and all go through the same
                                     ' provider selection as purchases.
-                                    .Type = 201
+                                    .Type = Globals.AlvoZaRemoteTransTypes.LockdownPhoneDebitRefund
                                     .UserAgent = String.Empty
 
                                 End With
@@ -1045,7 +1045,7 @@ Partial Public Class FinancialInterface
                                     End If
 
                                     .TransactionGUID = Guid
-                                    .Type = 217
+                                    .Type = Globals.AlvoZaRemoteTransTypes.LockdownDebitTimeTransactionVoid
                                     .UserAgent = String.Empty
 
                                 End With
@@ -2868,7 +2868,7 @@ Partial Public Class FinancialInterface
                                     .TransactionGUID = Me.Guid
                                     .ReversingTransactionGUID = Guid.Empty
                                     ' Type 211 with code WRFee.
-                                    .Type = 211
+                                    .Type = Globals.AlvoZaRemoteTransTypes.WRDebitFeePayment
                                     .UserAgent = String.Empty
                                 End With
 
@@ -2929,7 +2929,7 @@ Partial Public Class FinancialInterface
                                             .TFFee = 0
                                             .TransactionGUID = Me.Guid
                                             .ReversingTransactionGUID = firList(0).Guid
-                                            .Type = 212
+                                            .Type = Globals.AlvoZaRemoteTransTypes.WRDebitFeePaymentVoid
                                             .UserAgent = String.Empty
                                         End With
 
