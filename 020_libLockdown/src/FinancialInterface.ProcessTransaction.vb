@@ -1862,21 +1862,21 @@ Partial Public Class FinancialInterface
 
                                 ' A bill type not listed here is sent with type -1.
                                 If trans.BillType = Transaction.BillTypeEnum.ATMBankingFee Then
-                                    peType = 202
+                                    peType = Globals.AlvoZaRemoteTransTypes.AtmBankingFee
                                 ElseIf trans.BillType = Transaction.BillTypeEnum.BookingBankingFee Then
-                                    peType = 204
+                                    peType = Globals.AlvoZaRemoteTransTypes.BookingBankingFee
                                 ElseIf trans.BillType = Transaction.BillTypeEnum.OtherBankingFee Then
-                                    peType = 206
+                                    peType = Globals.AlvoZaRemoteTransTypes.OtherBankingFee
                                 ElseIf trans.BillType = Transaction.BillTypeEnum.CommissionTransfer Then
-                                    peType = 208
+                                    peType = Globals.AlvoZaRemoteTransTypes.CommissionFee
                                 Else
-                                    peType = -1
+                                    peType = Globals.AlvoZaRemoteTransTypes.Unspecified
                                 End If
                                 With remoteTransactions(0)
                                     ' The fee amount goes out as positive cents against the
                                     ' primary entity.
                                     .Amount = trans.WriteAmount
-                                    If peType = 208 Then
+                                    If peType = Globals.AlvoZaRemoteTransTypes.CommissionFee Then
                                         .ATMCode = "CommissionFee"
                                     Else
                                         .ATMCode = "BankingFee1"
@@ -1943,21 +1943,21 @@ Partial Public Class FinancialInterface
                                     Dim originalFacility As Facility = Globals.GlobalSettings.Facilities.Find(FacilityList.FindEnum.ByFacilityID, firList(0).FacilityID)
                                     If Not IsNothing(originalFacility) Then
                                         If trans.BillType = Transaction.BillTypeEnum.ATMBankingFee Then
-                                            peType = 203
+                                            peType = Globals.AlvoZaRemoteTransTypes.AtmBankingFeeVoid
                                         ElseIf trans.BillType = Transaction.BillTypeEnum.BookingBankingFee Then
-                                            peType = 205
+                                            peType = Globals.AlvoZaRemoteTransTypes.BookingBankingFeeVoid
                                         ElseIf trans.BillType = Transaction.BillTypeEnum.OtherBankingFee Then
-                                            peType = 207
+                                            peType = Globals.AlvoZaRemoteTransTypes.OtherBankingFeeVoid
                                         ElseIf trans.BillType = Transaction.BillTypeEnum.CommissionCredit Then
-                                            peType = 209
+                                            peType = Globals.AlvoZaRemoteTransTypes.CommissionFeeVoid
                                         Else
-                                            peType = -1
+                                            peType = Globals.AlvoZaRemoteTransTypes.Unspecified
                                         End If
                                         With remoteTransactions(0)
                                             ' Refunds are negative and carry the original
                                             ' entry's GUID as the transaction they reverse.
                                             .Amount = trans.WriteAmount * -1
-                                            If peType = 209 Then
+                                            If peType = Globals.AlvoZaRemoteTransTypes.CommissionFeeVoid Then
                                                 .ATMCode = "CommissionFeeRefund"
                                             Else
                                                 .ATMCode = "BankingFee1Refund"
@@ -2044,11 +2044,11 @@ Partial Public Class FinancialInterface
                                 ' The web deposit fee gets its own type and code. Any other
                                 ' bill type is sent as -1.
                                 If trans.BillType = Transaction.BillTypeEnum.WesternUnionDepositFee Then
-                                    peType = 219
+                                    peType = Globals.AlvoZaRemoteTransTypes.WesternUnionDepositFee
                                 ElseIf trans.BillType = Transaction.BillTypeEnum.WesternUnionWebDepositFee Then
-                                    peType = 221
+                                    peType = Globals.AlvoZaRemoteTransTypes.WesternUnionWebDepositFee
                                 Else
-                                    peType = -1
+                                    peType = Globals.AlvoZaRemoteTransTypes.Unspecified
                                 End If
                                 With remoteTransactions(0)
                                     .Amount = trans.WriteAmount
@@ -2147,11 +2147,11 @@ Partial Public Class FinancialInterface
                                     End If
                                     If Not IsNothing(origFacility) Then
                                         If trans.BillType = Transaction.BillTypeEnum.WesternUnionDepositFee Then
-                                            peType = 220
+                                            peType = Globals.AlvoZaRemoteTransTypes.WesternUnionDepositFeeVoid
                                         ElseIf trans.BillType = Transaction.BillTypeEnum.WesternUnionWebDepositFee Then
-                                            peType = 222
+                                            peType = Globals.AlvoZaRemoteTransTypes.WesternUnionWebDepositFeeVoid
                                         Else
-                                            peType = -1
+                                            peType = Globals.AlvoZaRemoteTransTypes.Unspecified
                                         End If
                                         With remoteTransactions(0)
                                             .Amount = trans.WriteAmount * -1
@@ -2239,9 +2239,9 @@ Partial Public Class FinancialInterface
                                 Dim peType As Integer
 
                                 If trans.BillType = Transaction.BillTypeEnum.MoneyGramV2DepositFee Then
-                                    peType = 223
+                                    peType = Globals.AlvoZaRemoteTransTypes.MoneyGramDepositFee
                                 Else
-                                    peType = -1
+                                    peType = Globals.AlvoZaRemoteTransTypes.Unspecified
                                 End If
                                 With remoteTransactions(0)
                                     .Amount = trans.WriteAmount
@@ -2325,9 +2325,9 @@ Partial Public Class FinancialInterface
 
                                     If Not IsNothing(top) Then
                                         If trans.BillType = Transaction.BillTypeEnum.MoneyGramV2DepositFee Then
-                                            peType = 224
+                                            peType = Globals.AlvoZaRemoteTransTypes.MoneyGramDepositFeeVoid
                                         Else
-                                            peType = -1
+                                            peType = Globals.AlvoZaRemoteTransTypes.Unspecified
                                         End If
                                         With remoteTransactions(0)
                                             .Amount = trans.WriteAmount * -1
