@@ -2464,7 +2464,7 @@ Partial Public Class FinancialInterface
                                     Else
                                         ' Status code 216 is treated as a duplicate, and other
                                         ' failures keep code and message.
-                                        If transResponse.StatusCode = 216 Then  'transaction has already been processed
+                                        If transResponse.StatusCode = CalbemexWebInterface.StatusCodes.AddFundsFailureDuplicateTransaction Then  'transaction has already been processed
                                             rc = ReturnCases.Duplicate
                                             t.Response = "Duplicate transaction"
                                         Else
