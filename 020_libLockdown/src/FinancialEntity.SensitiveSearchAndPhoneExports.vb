@@ -273,7 +273,7 @@ Partial Public Class FinancialEntity
                 ' The resident's site is looked up before the export. A nonzero result skips
                 ' the export and queues a GTLVACIInmateCreate retry record in its place.
                 Dim response As GTLVACIPhoneTime.GetInmateInfoResponse = GTLVACIPhoneTime.GetInmateInfo(Me)
-                If response.GetInmateInfoResult = 0 Then
+                If response.GetInmateInfoResult = GTLVACIPhoneTime.GTLVACICompletionCodes.Success Then
                     GTLVACIExport(response.SiteNumber)
                 Else
                     Dim interfaceItem As FinancialInterface = New FinancialInterface With

@@ -2575,7 +2575,7 @@ Partial Public Class FinancialInterface
                                 getResult = GTLVACIPhoneTime.GetInmateInfo(primaryEntity)
 
                                 ' A result of 0 means the inmate was found.
-                                If getResult.GetInmateInfoResult = 0 Then
+                                If getResult.GetInmateInfoResult = GTLVACIPhoneTime.GTLVACICompletionCodes.Success Then
                                     ' Deposits go only to inmates at the configured site
                                     ' number. Anyone else gets Error and is retried.
                                     If getResult.SiteNumber = Globals.GlobalSettings.UserOptions.GTLVACIDebitInterfaceSiteNumber Then 'this will be the default site number that will be reconciled too
@@ -2648,7 +2648,7 @@ Partial Public Class FinancialInterface
 
                                 ' A result of 0 means the inmate exists, so it is modified.
                                 ' Otherwise it is created, both at the reported site number.
-                                If getResult.GetInmateInfoResult = 0 Then 'inmate exists so modify
+                                If getResult.GetInmateInfoResult = GTLVACIPhoneTime.GTLVACICompletionCodes.Success Then 'inmate exists so modify
 
                                     'Modify the Primary Entity
                                     Dim modifyReturn As GTLVACIPhoneTime.ChangeInmateResponse
@@ -2711,7 +2711,7 @@ Partial Public Class FinancialInterface
                                     Dim newPin As String
                                     getResult = GTLVACIPhoneTime.GetInmateInfo(tfEnt)
 
-                                    If getResult.GetInmateInfoResult = 0 Then 'inmate exists so modify
+                                    If getResult.GetInmateInfoResult = GTLVACIPhoneTime.GTLVACICompletionCodes.Success Then 'inmate exists so modify
 
                                         'truncate pin @ last 4
                                         newPin = getResult.Pin.Substring(getResult.Pin.Length - 4)

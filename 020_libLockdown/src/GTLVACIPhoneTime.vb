@@ -255,7 +255,7 @@ Public Class GTLVACIPhoneTime
         ' Funds and sLog are read after this call, so the service must fill them.
         r.ReleaseInmateWithFundsResult = Service.ReleaseInmateWithFunds(r.UserName, CysariaUserKey, InmateID, r.SiteNumber, r.sLog, r.Funds)
 
-        If r.ReleaseInmateWithFundsResult = 0 Then
+        If r.ReleaseInmateWithFundsResult = GTLVACICompletionCodes.Success Then
             ' A zero balance books nothing, and the release still counts as done.
             If r.Funds > 0 Then
                 With GlobalSettings.SiteFunds.Find(GlobalSettings.UserOptions.PhoneCardFund())
@@ -344,7 +344,7 @@ Public Class GTLVACIPhoneTime
             r.ChangeInmateResult = Service.ChangeInmate(r.UserName, CysariaUserKey, InmateID, r.Pin, r.LName, r.FName, r.MName, r.LU, r.SiteNumber, r.sLog)
             EventLogEntry(GetType(GTLVACIPhoneTime), "Inmate " & InmateID & " was updated successfully.")
         Else
-            r.ChangeInmateResult = 0
+            r.ChangeInmateResult = IPResult.IPC_OK
         End If
         Return r
     End Function
