@@ -314,7 +314,7 @@ Public Class GTLVACIPhoneTime
         CysariaUserKey = GlobalSettings.UserOptions.CysariaWSUserKey()
         ' The PIN is the inmate ID followed by the phone password padded to four digits. For
         ' example, ID "1234" with password 56 gives "12340056". Longer passwords are not cut.
-        r.Pin = InmateID & Resident.PhonePassword.ToString.PadLeft(4, "0").ToString
+        r.Pin = InmateID & Resident.PhonePassword.ToString.PadLeft(4, "0")
         r.FName = Resident.FirstName
         r.LName = Resident.LastName
         r.MName = Resident.MiddleName
@@ -337,7 +337,7 @@ Public Class GTLVACIPhoneTime
             r.UserName = GlobalSettings.UserOptions.CysariaWSUserID()
             r.SiteNumber = GlobalSettings.UserOptions.GTLVACIDebitInterfaceSiteNumber()
             CysariaUserKey = GlobalSettings.UserOptions.CysariaWSUserKey()
-            r.Pin = InmateID & Resident.PhonePassword.ToString.PadLeft(4, "0").ToString
+            r.Pin = InmateID & Resident.PhonePassword.ToString.PadLeft(4, "0")
             r.FName = Resident.FirstName
             r.LName = Resident.LastName
             r.MName = Resident.MiddleName
