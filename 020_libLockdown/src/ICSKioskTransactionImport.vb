@@ -154,7 +154,7 @@ Public Class ICSKioskTransactionImport
 						' and a positive amount is reported as DatabaseError.
 						Throw New Exception("An interface fund must be set in the program options.")
 					End If
-					WriteConfirmationTransaction(PaymentID, InmateID, "SUCCESS", DepositAmount, 0)
+					WriteConfirmationTransaction(PaymentID, InmateID, "SUCCESS", DepositAmount, FailureCodes.Blank)
 
 				Else
 					Throw New Exception
