@@ -184,14 +184,14 @@ Public Class NorrofenBondingChargeInterface
 
     End Sub
     Protected Overrides Function AfterImport() As String
-        Dim Euc As New FinancialEntityList
+        Dim ActiveResidents As New FinancialEntityList
 
         ' Bonds and details must be loaded before parsing, because ProcessBondLine filters these
         ' lists to find existing bonds.
-        Euc.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident, 0, 0)
+        ActiveResidents.DBFind(True, FinancialEntityList.DBFindEnum.ActiveGroup, FinancialEntity.EntityGroupEnum.Resident, 0, 0)
 
         If _ImportBondOrCharge = BondOrCharge.Bond Then
-            _ResidentBonds.DBFind(True, TransactionList.DBFindEnum.AllBondsForEntityListNotCancelled, Euc.BuildEntityIDListString())
+            _ResidentBonds.DBFind(True, TransactionList.DBFindEnum.AllBondsForEntityListNotCancelled, ActiveResidents.BuildEntityIDListString())
             _ResidentBondDetails.DBFind(True, TransactionDetailList.DBFindEnum.ByTransactionIDList, _ResidentBonds.BuildTransactionIDList)
         End If
 
