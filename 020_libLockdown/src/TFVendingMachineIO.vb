@@ -149,7 +149,7 @@ Public Class TFVendingMachineIO : Inherits TFFileFromString
                 ' The machine still holds the price list ID from the file. It is looked up as a
                 ' WarehousePricelistID and replaced with the matching local PriceListID.
                 Dim l As PriceList = vmPriceLists.Find(PriceListList.FindEnum.WarehousePricelistID, vm.PriceListID)
-                vm.PriceListID = CInt(l.PriceListID)
+                vm.PriceListID = l.PriceListID
                 vm.DBUpdate(Nothing)
             End If
         Next
@@ -212,7 +212,7 @@ Public Class TFVendingMachineIO : Inherits TFFileFromString
                 'Add a new one
                 vld = New VendingLocationDetail
                 vld.VendingLocationID = vl.VendingLocationID
-                vld.ProductID = CInt(p.ProductID)
+                vld.ProductID = p.ProductID
                 vld.VendingRow = ivl.VendRow
                 vld.VendingColumn = ivl.VendCol
                 vld.DBNew(Nothing)
