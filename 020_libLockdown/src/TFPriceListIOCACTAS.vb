@@ -50,7 +50,7 @@ Public Class TFPriceListIOCACTAS
                 End If
             End If
             prodPr.PriceListID = _PriceList.PriceListID
-            prodPr.ProductID = CInt(prod.ProductID)
+            prodPr.ProductID = prod.ProductID
             ' Only the word TAXABLE, trimmed and in any case, sets both tax flags. Any other value
             ' clears both.
             If pl.TaxAble.Trim.ToUpper = "TAXABLE" Then
