@@ -377,7 +377,7 @@ Public Class TFPurchaseOrderIO
 			ElseIf _Type = ExportType.FromMainWarehouse AndAlso POReceiptDirectImport = False Then
 				RaiseEvent POLineItemRead(newVendorProduct.SKU, L.QtyOrdered, L.Value)
 			Else
-				RaiseEvent POLineItemRead(CInt(newProduct.OrderCode), CInt(L.QtyOrdered), L.Value)
+				RaiseEvent POLineItemRead(newProduct.OrderCode, CInt(L.QtyOrdered), L.Value)
 			End If
 
 		End With
