@@ -204,7 +204,7 @@ Partial Public Class Transaction
         DBUpdateLedger(Database, Debit, Credit, WriteAmount, 0)
 
         ' The over/short fund carries the difference.
-        Dim Fund As FinancialEntity = Globals.GlobalSettings.SiteFunds.Find(CLng(Globals.GlobalSettings.UserOptions.OverShortEntityID))
+        Dim Fund As FinancialEntity = Globals.GlobalSettings.SiteFunds.Find(Globals.GlobalSettings.UserOptions.OverShortEntityID)
         If Fund IsNot Nothing Then
             PostPair(Database, AccountList.AccountType.LIAB_FUND_BALANCE, Fund, Nothing, 0,
                      AccountList.AccountType.EXPENSE_FUND_COUNTERROR, Fund, Nothing, 0, WriteAmount)
