@@ -377,7 +377,7 @@ Partial Public Class Transaction
                         ' Tax is moved only for sales bills with tax, and not when the parent
                         ' transaction carries a CreditOrigTransID.
                         If (Bill.BillType = BillTypeEnum.SalesFeesWithSalesTax) And (ParentTrans Is Nothing OrElse ParentTrans.CreditOrigTransID = 0) Then
-                            Me.BillPaymentTaxTransfer(Bill, lnPayAmount,BankAccountID, CInt(lnOrigWriteAmount), CInt(lnOrigClrAmount), oBillPay, ldSecEntity)
+                            Me.BillPaymentTaxTransfer(Bill, lnPayAmount,BankAccountID, lnOrigWriteAmount, lnOrigClrAmount, oBillPay, ldSecEntity)
                         End If
 
                         ' MaxAmount is ByRef, so the caller gets back what is left after this
