@@ -87,7 +87,7 @@ Public Class TFPreorderIO  'Fixed length fields
         If mvarFF.Count > 0 Then
             TT = R.Next(0, mvarFF.Count)
 
-            L = mvarFF(TT).ResidentIDString.ToString.PadRight(10)
+            L = mvarFF(TT).ResidentIDString.PadRight(10)
         Else
             L = LineNumber.ToString.PadRight(10)
         End If
