@@ -299,8 +299,8 @@ Partial Public Class TransactionList
         trans = NewTransaction()
         trans.Type = Transaction.TransactionType.ACH
         trans.DateWritten = Date.Now()
-        trans.CommentOrig = "ACH #" & ACHNumber.ToString & " posted on " & PostDate.ToShortDateString & "."
-        trans.CheckNumber = ACHNumber.ToString.Trim
+        trans.CommentOrig = "ACH #" & ACHNumber & " posted on " & PostDate.ToShortDateString & "."
+        trans.CheckNumber = ACHNumber.Trim
         If Not ReleaseList Is Nothing Then
             For Each myRelease In ReleaseList
                 tlist.DBFind(True, DBFindEnum.TransactionByID, myRelease.TransactionID)
@@ -397,7 +397,7 @@ Partial Public Class TransactionList
 
         trans.Type = Transaction.TransactionType.ACHDeposit
         trans.DateWritten = DateNow()
-        trans.CommentOrig = String.Format("Caldenex Direct Deposit ACH #{0} posted on {1}.", ACHNumber.ToString, trans.DateWritten)
+        trans.CommentOrig = String.Format("Caldenex Direct Deposit ACH #{0} posted on {1}.", ACHNumber, trans.DateWritten)
         trans.CheckNumber = ACHNumber.Trim
 
         If Not ImportItems Is Nothing AndAlso ImportItems.Count > 0 Then
