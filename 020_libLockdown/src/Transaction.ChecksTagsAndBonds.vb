@@ -259,7 +259,7 @@ Partial Public Class Transaction
         If (Bond.TransactionID <> Detail.TransactionID) Then Throw New BondException("Bond transaction and detail do not match.")
         If (Bond.IsVoided) Then Throw New BondException("This Bond has been voided.  It cannot be cancelled")
         ' Only bonds with status 0 (unpaid) may be cancelled.
-        If (Detail.BondStatus <> 0) Then Throw New BondException("This bond cannot be cancelled.  Only unpaid bonds can be cancelled.")
+        If (Detail.BondStatus <> TransactionDetail.BondStatuses.Unpaid) Then Throw New BondException("This bond cannot be cancelled.  Only unpaid bonds can be cancelled.")
 
         'don't check bond status, let's them cancel on release, etc.
         If (Not Bond.IsCleared) Then
