@@ -233,13 +233,13 @@ Partial Public Class Transaction
 
             ' Any tag value not listed here shows as an empty status.
             Select Case Tag
-                Case 1 : RetVal = "Approved"
-                Case 5000 : RetVal = "Processed"
-                Case 5001 : RetVal = "Pulled"
-                Case 5002 : RetVal = "Shipped"
+                Case StatusType.Approved : RetVal = "Approved"
+                Case StatusType.Processed : RetVal = "Processed"
+                Case StatusType.Pulled : RetVal = "Pulled"
+                Case StatusType.Shipped : RetVal = "Shipped"
                 Case TagEnum.POTaggedOnHold : RetVal = "On Hold"
                 Case TagEnum.POTaggedOwing : RetVal = "Owing"
-                Case 0 : RetVal = ""
+                Case StatusType.Unspecified : RetVal = ""
             End Select
 
             Return RetVal
