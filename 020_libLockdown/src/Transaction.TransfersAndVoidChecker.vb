@@ -156,7 +156,7 @@ Partial Public Class Transaction
                     End If
 
                     If tempWriteAmount > 0 Then
-                        tempNewTransactionId = GiftCardEntity.BillInternal(Nothing, DebtEntity, tempWriteAmount, TempString, 7, BankAccountID, 0, _
+                        tempNewTransactionId = GiftCardEntity.BillInternal(Nothing, DebtEntity, tempWriteAmount, TempString, BillTypeEnum.GiftCardDeposit, BankAccountID, 0, _
                                                     DateNow(), DateNow(), "", 0, 0, 0, True, 0, True, True, MyDetail.TaxAmount, _
                                                     False, False, False, BillIDs, "", True, Nothing, _
                                                     MyDetail.DepositorName, MyDetail.DepositorAddress, CashDrawerID, 0, 0, _
@@ -165,7 +165,7 @@ Partial Public Class Transaction
                     End If
 
                     If LoanWriteAmount > 0 Then
-                        tempNewTransactionId = GiftCardEntity.BillInternal(Nothing, ResidentEntity, LoanWriteAmount, Comment, 7, BankAccountID, 0, _
+                        tempNewTransactionId = GiftCardEntity.BillInternal(Nothing, ResidentEntity, LoanWriteAmount, Comment, BillTypeEnum.GiftCardDeposit, BankAccountID, 0, _
                                                     DateNow(), DateNow(), "", 0, 0, 0, True, 0, True, True, MyDetail.TaxAmount, _
                                                     False, False, False, BillIDs, "", True, Nothing, _
                                                     MyDetail.DepositorName, MyDetail.DepositorAddress, CashDrawerID, 0, 0, _
