@@ -14,7 +14,7 @@ Partial Public Class TransactionList
     ''' </summary>
     Private Function DBFindSingle(ByVal ClearRecords As Boolean, ByVal Type As DBFindEnum, ByVal Value As Object, ByVal Adapter As IDbDataAdapter) As Boolean
         Dim db As clDatabase.Database = Globals.GlobalSettings.Database
-        Dim ItemType As Transaction.TransactionType = 0
+        Dim ItemType As Transaction.TransactionType = Transaction.TransactionType.None
         Dim ByField As String = "OrigTransactionID"
         Dim BillType As Integer = -1
         Dim LiveOnly As Boolean = False
@@ -542,7 +542,7 @@ Partial Public Class TransactionList
         End Select
 
         db.AddSelectParameter(ByField, Value)
-        If ItemType <> 0 Then db.AddSelectParameter("TransactionType", ItemType)
+        If ItemType <> Transaction.TransactionType.None Then db.AddSelectParameter("TransactionType", ItemType)
         ' A bill's type is stored in the AddType column.
         If BillType >= 0 Then db.AddSelectParameter("AddType", BillType)
         If LiveOnly Then db.AddSelectParameter("IsVoided", 0)
