@@ -23,8 +23,6 @@ Public Class TelteDorServiceWrapper
 
         ' The proxy takes its connection details in one request object, while the service
         ' credentials travel as a separate argument built from the inherited Creds.
-        Dim Answer As TelteDorProxy.TelteDorGetInmatesResponse = _WS.GetInmates(Req, WSTokenManager.GetServiceAnswerComponents(Of TelteDorProxy.AnswerComponents)(Creds))
-
-        Return Answer
+        Return _WS.GetInmates(Req, WSTokenManager.GetServiceAnswerComponents(Of TelteDorProxy.AnswerComponents)(Creds))
     End Function
 End Class
