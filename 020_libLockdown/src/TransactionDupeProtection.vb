@@ -239,7 +239,6 @@ Public Class TransactionDupeProtection
   ''' any fund ID of 0 or less, returns False. Any of the three entities may be Nothing.
   ''' </summary>
   Public Shared Function ValidForProtection(ByVal Entity As FinancialEntity, ByVal SecEntity As FinancialEntity, ByVal ThirdEntity As FinancialEntity, ByVal TransType As Transaction.TransactionType, ByVal TransSubType As Integer) As Boolean
-    Dim bValid As Boolean = False
     Dim PhoneCardBillFound As Boolean = False
 
     If TransType = Transaction.TransactionType.Bill Then
@@ -253,8 +252,7 @@ Public Class TransactionDupeProtection
       End If
     End If
 
-    bValid = PhoneCardBillFound
-    Return bValid
+    Return PhoneCardBillFound
 
   End Function
 
