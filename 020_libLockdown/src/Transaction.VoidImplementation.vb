@@ -682,8 +682,8 @@ Partial Public Class Transaction
 
                         ' Each inventory transaction is added to the shared repost list only once.
                         ' DBFind with False appends to the list.
-                        Dim FindList As Transaction = RepostTransactions.Find(TransactionID)
-                        If (FindList Is Nothing) Then
+                        Dim ListedTran As Transaction = RepostTransactions.Find(TransactionID)
+                        If (ListedTran Is Nothing) Then
                             RepostTransactions.DBFind(False, TransactionList.DBFindEnum.TransactionByID, TransactionID)
                         End If
 
