@@ -132,8 +132,8 @@ Partial Public Class ucQuickDates
                     tDateStart = tDateEnd.Subtract(New TimeSpan(28, 0, 0, 0))
                     tDateEnd = tDateEnd.Subtract(New TimeSpan(1, 0, 0))
             End Select
-            dtStartDate.Value = CDate(tDateStart)
-            dtEndDate.Value = CDate(tDateEnd)
+            dtStartDate.Value = tDateStart
+            dtEndDate.Value = tDateEnd
             _bSettingQuickDate = False
         End If
     End Sub
