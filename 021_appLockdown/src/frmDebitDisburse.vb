@@ -663,7 +663,7 @@ Public Class frmDebitDisburse
             ' LoadResidentContacts.
             If Not cmbContactSelect.Text = "Add New Disburse Contact..." Then
                 _ResidentContact = DirectCast(cmbContactSelect.Value, libLockdown.Contact)
-                If CType(_ResidentContact, libLockdown.Contact).Type = libLockdown.Contact.ContactType.Primary AndAlso Not _Resident.SocialSecurityID = String.Empty Then
+                If _ResidentContact.Type = libLockdown.Contact.ContactType.Primary AndAlso Not _Resident.SocialSecurityID = String.Empty Then
                     txtSocialSecurity.Text = _Resident.SocialSecurityID
                 Else
                     ' "--" is the ###-##-#### mask with no digits entered; ValidForm treats it as
