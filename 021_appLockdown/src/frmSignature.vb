@@ -287,7 +287,7 @@ Public Class frmSignature
                             Hid.DeviceAttributes.Size = System.Runtime.InteropServices.Marshal.SizeOf(Hid.DeviceAttributes)
 
                             'Retrieve a structure that contains the device's attributes.
-                            y = libBookingKiosk.HidApiDeclarations.HidD_GetAttributes(CInt(status), Hid.DeviceAttributes)
+                            y = libBookingKiosk.HidApiDeclarations.HidD_GetAttributes(status, Hid.DeviceAttributes)
 
                             'Find out if the device matches the one we're looking for.
                             If (y = True) Then
