@@ -130,7 +130,7 @@ Public Class ucInvoicePrinting
             If objInvoice.IsCollect Then strInvoice &= "*"
             If objInvoice.IsVending Then strInvoice &= "~"
 
-            If Globals.GlobalSettings.UserOptions.PostOnlyRestrictionOnInvoices Then strInvoice &= GetPostWithinInvoiceName(CInt(objInvoice.InvoiceID))
+            If Globals.GlobalSettings.UserOptions.PostOnlyRestrictionOnInvoices Then strInvoice &= GetPostWithinInvoiceName(objInvoice.InvoiceID)
 
             ' TotalAmount is in cents and is formatted with 2 decimals, no parentheses and no
             ' digit grouping. For example, 123456 shows as $1234.56 under a US culture.
@@ -273,7 +273,7 @@ Public Class ucInvoicePrinting
             End If
 
             If Not objInvoice Is Nothing Then
-                modReports.RunCustomerResHousingReportSubtotals(Destination, CInt(objInvoice.InvoiceID), Nothing, objFundResidents, Now(), Now(),
+                modReports.RunCustomerResHousingReportSubtotals(Destination, objInvoice.InvoiceID, Nothing, objFundResidents, Now(), Now(),
                   modReports.CreditView.ShowNonCredits, lblLocations.Text)
             Else
                 modReports.RunCustomerResHousingReportSubtotals(Destination, 0, Nothing, objFundResidents, dtStartDate.Value, MaxDayDate(dtEndDate.Value),
@@ -363,7 +363,7 @@ Public Class ucInvoicePrinting
             If Not Me.lblPeriodReporting.Visible Then
                 MessageBox.Show("This report may only be run for a single invoice", "")
             ElseIf objInvoice IsNot Nothing Then
-                modReports.RunCommissionTransferDetailReport(Destination, CInt(objInvoice.InvoiceID))
+                modReports.RunCommissionTransferDetailReport(Destination, objInvoice.InvoiceID)
             End If
         End If
 
@@ -653,7 +653,7 @@ Public Class ucInvoicePrinting
                 ' The residents-only setting skips the invoice export.
                 If Not Globals.GlobalSettings.UserOptions.GoldenEagleResidentsOnly Then
                     Dim eagle As New EagleIO
-                    eagle.ExportLANDAVELFile(CInt(objInvoice.InvoiceID), Nothing)
+                    eagle.ExportLANDAVELFile(objInvoice.InvoiceID, Nothing)
                 End If
             End If
 
@@ -666,12 +666,12 @@ Public Class ucInvoicePrinting
             'Prinebex
             If Globals.GlobalSettings.UserOptions.PrinebexInterfaceEnabled Then
                 Dim objPrinebex As New PrinebexIO
-                objPrinebex.ExportLANDAVELFile(CInt(objInvoice.InvoiceID), Nothing)
+                objPrinebex.ExportLANDAVELFile(objInvoice.InvoiceID, Nothing)
             Else
                 'Selridex
                 If Globals.GlobalSettings.UserOptions.SelridexInterfaceEnable Then
                     Dim objSelridex As New SelridexIO
-                    objSelridex.ExportLANDAVELFile(CInt(objInvoice.InvoiceID), Nothing)
+                    objSelridex.ExportLANDAVELFile(objInvoice.InvoiceID, Nothing)
                 End If
             End If
 
