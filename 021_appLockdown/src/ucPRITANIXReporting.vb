@@ -496,17 +496,17 @@ Public Class ucPRITANIXReporting
                     ' DayOfWeek counts Sunday as 0, so going back DayOfWeek + 7 days lands on the
                     ' Sunday of the previous week. For example, on a Wednesday (3) it goes back 10
                     ' days, and the end is that Sunday plus 6 days, a Saturday.
-                    vStartDate = CDate((Date.Today.Subtract(New TimeSpan(Date.Today.DayOfWeek + 7, 0, 0, 0))))
+                    vStartDate = Date.Today.Subtract(New TimeSpan(Date.Today.DayOfWeek + 7, 0, 0, 0))
                     vEndDate = vStartDate.Add(New TimeSpan(6, 0, 0, 0))
                 Case ucPRITANIXReporting.QuickDates.MonthToDate
                     ' Going back Day - 1 days gives the first of the month.
-                    vStartDate = CDate((Date.Today.Subtract(New TimeSpan(Date.Today.Day - 1, 0, 0, 0))))
-                    vEndDate = CDate((Date.Today))
+                    vStartDate = Date.Today.Subtract(New TimeSpan(Date.Today.Day - 1, 0, 0, 0))
+                    vEndDate = Date.Today
                 Case ucPRITANIXReporting.QuickDates.Today
-                    vStartDate = CDate(Date.Today)
-                    vEndDate = CDate(Date.Today)
+                    vStartDate = Date.Today
+                    vEndDate = Date.Today
                 Case ucPRITANIXReporting.QuickDates.Last4FullWeeks
-                    vEndDate = CDate((Date.Today.Subtract(New TimeSpan(Date.Today.DayOfWeek, 0, 0, 0))))
+                    vEndDate = Date.Today.Subtract(New TimeSpan(Date.Today.DayOfWeek, 0, 0, 0))
                     vStartDate = vEndDate.Subtract(New TimeSpan(28, 0, 0, 0))
                     ' Moving back one hour from midnight Sunday gives Saturday 11 PM. RunReports
                     ' keeps only the date part through ToShortDateString, so the range ends on
@@ -516,12 +516,12 @@ Public Class ucPRITANIXReporting
                     vEndDate = vEndDate.Subtract(New TimeSpan(1, 0, 0)) ' go back one hour to set to the day before
                 Case ucPRITANIXReporting.QuickDates.WeekToDate
                     ' Going back DayOfWeek days gives the Sunday of this week.
-                    vStartDate = CDate((Date.Today.Subtract(New TimeSpan(CInt(Date.Today.DayOfWeek), 0, 0, 0))))
-                    vEndDate = CDate((Date.Today))
+                    vStartDate = Date.Today.Subtract(New TimeSpan(CInt(Date.Today.DayOfWeek), 0, 0, 0))
+                    vEndDate = Date.Today
                 Case ucPRITANIXReporting.QuickDates.YearToDate
                     ' Going back DayOfYear - 1 days gives the first day of the year.
-                    vStartDate = CDate((Date.Today.Subtract(New TimeSpan(Date.Today.DayOfYear - 1, 0, 0, 0))))
-                    vEndDate = CDate((Date.Today))
+                    vStartDate = Date.Today.Subtract(New TimeSpan(Date.Today.DayOfYear - 1, 0, 0, 0))
+                    vEndDate = Date.Today
             End Select
             Me.dtStartDate.Value = vStartDate
             Me.dtEndDate.Value = vEndDate
