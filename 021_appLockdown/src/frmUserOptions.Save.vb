@@ -1510,7 +1510,7 @@ Partial Public Class frmUserOptions
             ' and the second part is then split on the space into minutes and the AM/PM marker.
             ' Text without a colon or without the space leaves an array index out of range, and
             ' the save ends in the outer Catch.
-            strAutoOrderPostTime = tmAutoOrderPostTime.Text.ToString.Split(":")
+            strAutoOrderPostTime = tmAutoOrderPostTime.Text.Split(":")
 
             'Breaks apart hours, minutes and AM/PM from eachother
             strTimeSplit = strAutoOrderPostTime(1).Split(" ")
@@ -1650,7 +1650,7 @@ Partial Public Class frmUserOptions
             strAutoOrderPostTime = New String(3) {}
 
             ' Same "h:mm AM" parsing and failure cases as the order post time.
-            strAutoOrderPostTime = timPositivePayExport.Text.ToString.Split(":")
+            strAutoOrderPostTime = timPositivePayExport.Text.Split(":")
 
             'Breaks apart hours, minutes and AM/PM from eachother
             strTimeSplit = strAutoOrderPostTime(1).Split(" ")
@@ -1681,7 +1681,7 @@ Partial Public Class frmUserOptions
             'Vending Post
             strAutoOrderPostTime = New String(3) {}
 
-            strAutoOrderPostTime = tmVendingPostTime.Text.ToString.Split(":")
+            strAutoOrderPostTime = tmVendingPostTime.Text.Split(":")
 
             'Breaks apart hours, minutes and AM/PM from eachother
             strTimeSplit = strAutoOrderPostTime(1).Split(" ")
@@ -2039,7 +2039,7 @@ Partial Public Class frmUserOptions
 
             ' Same "h:mm AM" parsing and failure cases as the order post time, including 12 AM
             ' ending as hour 0.
-            strAutoOrderPostTime = tmAutoCreditPostTime.Text.ToString.Split(":")
+            strAutoOrderPostTime = tmAutoCreditPostTime.Text.Split(":")
 
             'Breaks apart hours, minutes and AM/PM from eachother
             strTimeSplit = strAutoOrderPostTime(1).Split(" ")
