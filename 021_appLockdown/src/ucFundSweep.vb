@@ -628,9 +628,9 @@ Public Class ucFundSweep
         If chkCollections.Checked Then
             _Transactions.Clear()
             For Each fund In Funds
-                _Transactions.DBFind(False, TransactionList.DBFindEnum.ByEntityID_ALL, fund.EntityID, 0, CDate(dtBalanceDate.Text.ToString), MaxDayDate(CDate(dtBalanceEnd.Text.ToString)))
-                StartDate = CDate(dtBalanceDate.Text.ToString)
-                EndDate = MaxDayDate(CDate(dtBalanceEnd.Text.ToString))
+                _Transactions.DBFind(False, TransactionList.DBFindEnum.ByEntityID_ALL, fund.EntityID, 0, CDate(dtBalanceDate.Text), MaxDayDate(CDate(dtBalanceEnd.Text)))
+                StartDate = CDate(dtBalanceDate.Text)
+                EndDate = MaxDayDate(CDate(dtBalanceEnd.Text))
             Next
             BindGrids()
         Else
@@ -656,9 +656,9 @@ Public Class ucFundSweep
             UltraLabel4.Visible = chkCollections.Checked
             _Transactions.Clear()
             For Each fund In Funds
-                _Transactions.DBFind(False, TransactionList.DBFindEnum.ByEntityID_ALL, fund.EntityID, 0, CDate(dtBalanceDate.Text.ToString), MaxDayDate(CDate(dtBalanceEnd.Text.ToString)))
-                StartDate = CDate(dtBalanceDate.Text.ToString)
-                EndDate = MaxDayDate(CDate(dtBalanceEnd.Text.ToString))
+                _Transactions.DBFind(False, TransactionList.DBFindEnum.ByEntityID_ALL, fund.EntityID, 0, CDate(dtBalanceDate.Text), MaxDayDate(CDate(dtBalanceEnd.Text)))
+                StartDate = CDate(dtBalanceDate.Text)
+                EndDate = MaxDayDate(CDate(dtBalanceEnd.Text))
             Next
         End If
         BindGrids()
