@@ -378,7 +378,7 @@ Partial Public Class frmUserOptions
         Try
             Dim size As Decimal
             If IsNumeric(txtReportFooterSize.Text) Then
-                If CDec(CStr(txtReportFooterSize.Text)) > 15 Or CDec(CStr(txtReportFooterSize.Text)) < 2 Then
+                If CDec(txtReportFooterSize.Text) > 15 Or CDec(txtReportFooterSize.Text) < 2 Then
                     size = Globals.GlobalSettings.UserOptions.PrintOptions.ReportFooterSizeInPoints
                     txtReportFooterSize.Text = CStr(size)
                     MessageBox.Show("Report footer size must be from 2 to 15.", "Lockdown")
