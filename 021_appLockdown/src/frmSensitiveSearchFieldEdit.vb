@@ -187,8 +187,7 @@ Public Class frmSensitiveSearchFieldEdit
             Case SensitiveSearchFieldEnum.Resident_ID
                 ' The resident ID length comes from user options, not a constant. It is still
                 ' capped by CalculateTrueMax.
-                Dim ResEXL As Int32 = Globals.GlobalSettings.UserOptions.ResidentIDDigits()
-                Return ResEXL
+                Return Globals.GlobalSettings.UserOptions.ResidentIDDigits()
             Case SensitiveSearchFieldEnum.Letter_or_Character
                 Return MaxFieldLengthLetter
             Case SensitiveSearchFieldEnum.Gender
