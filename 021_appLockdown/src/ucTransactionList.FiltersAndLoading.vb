@@ -68,9 +68,7 @@ Partial Public Class ucTransactionList
             If gridTransactions.Selected.Rows.Count < 1 Then
                 Return Nothing
             End If
-            Dim t As Transaction
-            t = Transactions.Find(gridTransactions.Selected.Rows(Index).Cells.Item("TransactionID").Value)
-            Return t
+            Return Transactions.Find(gridTransactions.Selected.Rows(Index).Cells.Item("TransactionID").Value)
         End Get
     End Property
 
