@@ -350,7 +350,7 @@ Public Class frmInmateBill
 
 
     Protected Overrides Function ShowFix() As Boolean
-        Dim GlobalQQQ As New TFGlobals
+        Dim TF As New TFGlobals
         TFGlobals.MainForm.ShowFixScreen(Transaction.TransactionType.Bill)
     End Function
 
