@@ -77,12 +77,12 @@ Public Class ucEmployers
 
     Private Sub gridEmployers_DoubleClick(sender As Object, e As EventArgs) Handles gridEmployers.DoubleClick
         If gridEmployers.Selected.Rows.Count > 0 Then
-            Dim OESes As New frmEmployerEdit()
+            Dim EdEmployer As New frmEmployerEdit()
             ' The selected row's EntityID text is converted to Long and used to fetch that
             ' employer from _Employers.
-            OESes.Customer = _Employers.Find(CLng(gridEmployers.Selected.Rows(0).Cells("EntityID").Text))
-            OESes.ShowDialog()
-            OESes.Dispose()
+            EdEmployer.Customer = _Employers.Find(CLng(gridEmployers.Selected.Rows(0).Cells("EntityID").Text))
+            EdEmployer.ShowDialog()
+            EdEmployer.Dispose()
             LoadEmployers()
         End If
     End Sub
