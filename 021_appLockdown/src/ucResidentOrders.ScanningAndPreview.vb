@@ -108,10 +108,10 @@ Partial Public Class ucResidentOrders
                     ' IndexOf takes the first match of the extension text, and the timestamp goes
                     ' in there, so "batch.sof" becomes "batch-yyyyMMddHHmmss.sof".
                     Dim subpos As Integer = name.IndexOf(sofFile.Extension)
-                    Dim mingname As String = name.Insert(subpos, "-" & DateTime.Now.ToString("yyyyMMddHHmmss"))
+                    Dim archivedName As String = name.Insert(subpos, "-" & DateTime.Now.ToString("yyyyMMddHHmmss"))
                     ' Moving the file into the Archive subfolder keeps it out of the next picker,
                     ' which lists *.sof in SiteDir's top directory only.
-                    sofFile.MoveTo(IO.Path.Combine(archiveDir.FullName, mingname))
+                    sofFile.MoveTo(IO.Path.Combine(archiveDir.FullName, archivedName))
                 Catch ex As Exception
                     MessageBox.Show("Error archiving file: " & ex.ToString)
                     ' An archive failure also resets the display, even though ScanFile has already
