@@ -85,11 +85,11 @@ Partial Public Class frmUserOptions
     End Sub
 
     Private Sub lblPhoneLogErase_Click(sender As Object, e As EventArgs) Handles lblPhoneLogErase.Click
-        Dim votelanActivation As MsgBoxResult
-        votelanActivation = MsgBox("This will erase the phone ordering call log.  Is this what you want to do?", vbYesNoCancel, "Confirm Action")
-        If votelanActivation = vbYes Then
-            votelanActivation = MsgBox("This will delete ALL phone log entries.  The phone usage reports will be not be available for past phone calls.  Are you sure?", vbYesNoCancel)
-            If votelanActivation = vbYes Then
+        Dim Result As MsgBoxResult
+        Result = MsgBox("This will erase the phone ordering call log.  Is this what you want to do?", vbYesNoCancel, "Confirm Action")
+        If Result = vbYes Then
+            Result = MsgBox("This will delete ALL phone log entries.  The phone usage reports will be not be available for past phone calls.  Are you sure?", vbYesNoCancel)
+            If Result = vbYes Then
                 ' No WHERE clause, so every call log row is removed; two Yes answers are required
                 ' first.
                 GlobalSettings.Database.SQLNonQuery("DELETE FROM IVRCALLS")
@@ -144,11 +144,11 @@ Partial Public Class frmUserOptions
     End Sub
 
     Private Sub lblDeleteAllUPCs_Click(sender As Object, e As EventArgs)
-        Dim votelanActivation As MsgBoxResult
-        votelanActivation = MsgBox("This will delete ALL UPC information for all products.  It is unrecoverable.  Are you really sure?", vbYesNoCancel)
-        If votelanActivation = vbYes Then
-            votelanActivation = MsgBox("Click YES to permanently delete all UPC information.", vbYesNoCancel)
-            If votelanActivation = vbYes Then
+        Dim Result As MsgBoxResult
+        Result = MsgBox("This will delete ALL UPC information for all products.  It is unrecoverable.  Are you really sure?", vbYesNoCancel)
+        If Result = vbYes Then
+            Result = MsgBox("Click YES to permanently delete all UPC information.", vbYesNoCancel)
+            If Result = vbYes Then
                 ' No WHERE clause, so every UPC for every product is removed; two Yes answers are
                 ' required first.
                 GlobalSettings.Database.SQLNonQuery("DELETE FROM ProductUPCs")
