@@ -115,7 +115,7 @@ Public Class frmPlanAgreement
             objItem = New Infragistics.Win.ValueListItem
             objItem.DataValue = objContact
             ' DisplayText starts empty, so contacts of any other type show only the street.
-            If objContact.Type = 1 Then objItem.DisplayText = "Primary: "
+            If objContact.Type = Contact.ContactType.Primary Then objItem.DisplayText = "Primary: "
             objItem.DisplayText &= objContact.HomeStreet
             cmbResidentContacts.Items.Add(objItem)
             ' ContactID 0, or an ID not in the list, leaves the first row selected. If the same ID

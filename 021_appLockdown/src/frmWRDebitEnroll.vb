@@ -27,7 +27,7 @@ Public Class frmWRDebitEnroll
 
             NewListItem.DataValue = objContact
 
-            If objContact.Type = 1 Then    ' 0 = financial 1 = resident
+            If objContact.Type = Contact.ContactType.Primary Then    ' 0 = financial 1 = resident
                 NewListItem.DisplayText = "Primary: "
             End If
 
@@ -106,7 +106,7 @@ Public Class frmWRDebitEnroll
         Dim objContact As New Contact
 
         objContact.EntityID = Resident.EntityID
-        objContact.Type = 1
+        objContact.Type = Contact.ContactType.Primary
 
         Dim PrevPrimaryID As Integer = 0
 
@@ -145,8 +145,8 @@ Public Class frmWRDebitEnroll
                 ' Only one contact may be primary (Type 1), so every other primary contact is
                 ' demoted to Type 0 and written back to the database one at a time.
                 For Each dbContacte In _ResidentContacts
-                    If dbContacte.ContactID <> _ResidentContact.ContactID AndAlso dbContacte.Type = 1 Then
-                        dbContacte.Type = 0
+                    If dbContacte.ContactID <> _ResidentContact.ContactID AndAlso dbContacte.Type = Contact.ContactType.Primary Then
+                        dbContacte.Type = Contact.ContactType.Unspecified
                         dbContacte.DBUpdate(Nothing)
                     End If
                 Next

@@ -68,7 +68,7 @@ Public Class ucWRDebitCardLoad
         Dim ResidentContact As Contact = Nothing
         Contacts.DBFind(ContactList.DBFindEnum.ByEntityID, _Resident.EntityID)
         For Each c As Contact In Contacts
-            If ResidentContact Is Nothing OrElse c.Type = 1 Then ResidentContact = c
+            If ResidentContact Is Nothing OrElse c.Type = Contact.ContactType.Primary Then ResidentContact = c
         Next
         If ResidentContact Is Nothing AndAlso GlobalSettings.UserOptions.UseSiteAddressOnDebitReleases("") Then
             ResidentContact = GlobalSettings.Site.GetPrimaryContact
