@@ -92,7 +92,7 @@ Public Class ucBill
             If _Entity IsNot Nothing AndAlso _Entity.EntityID > 0 Then
                 q.DBFind(True, TransactionList.DBFindEnum.ActiveBillsByEntity, _Entity.EntityID)
                 If _PayEntity.EntityID > 0 Then
-                    q.ActivateFilter("SecEntityID = " & CLng(_PayEntity.EntityID), "DateWritten DESC", DataViewRowState.CurrentRows)
+                    q.ActivateFilter("SecEntityID = " & _PayEntity.EntityID, "DateWritten DESC", DataViewRowState.CurrentRows)
                 End If
             End If
             Return q
