@@ -185,7 +185,7 @@ Public Class frmCreditReasons
             End If
 
             If _mnuShowActive.Checked And _mnuShowInactive.Checked Then
-                If CBool(it.IsActive) Then
+                If it.IsActive Then
                     vli.DisplayText = t & " " & "(Active)"
                 Else
                     vli.DisplayText = t & " " & "(Inactive)"
