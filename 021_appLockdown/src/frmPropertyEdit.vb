@@ -182,7 +182,7 @@ Public Class frmPropertyEdit
             If _ResidentProperty Is Nothing Then
                 If _GUIDReceiveBatch = Guid.Empty Then _GUIDReceiveBatch = Guid.NewGuid
                 ' With no resident (the property screen's New) the item is received unassigned.
-                Call If(_Resident, New FinancialEntity).CreateProperty(txtDescription.Text.Trim, nmValue.Value, CInt(Group.PropertyGroupID), dtReceived.Value, txtComment.Text,
+                Call If(_Resident, New FinancialEntity).CreateProperty(txtDescription.Text.Trim, nmValue.Value, Group.PropertyGroupID, dtReceived.Value, txtComment.Text,
                                          cmbLocation1.Text, cmbLocation2.Text, cmbLocation3.Text, txtItemNumber.Text.Trim, _ResidentPropertyList,
                                          "", False, CType(0, ResidentProperty.PropertyCondition), 0, CInt(nmQty.Value), _InventoryEntityID,
                                          _GUIDReceiveBatch, Guid.Empty)
