@@ -378,7 +378,7 @@ Public Class frmUsers
                         Else
                             Dim askgroups As New UserList
                             askgroups.DBFind(UserList.DBFindEnum.ByUserID, fac.AllowedUserID)
-                            Dim askgroup As User = askgroups.Find(CInt(fac.AllowedUserID))
+                            Dim askgroup As User = askgroups.Find(fac.AllowedUserID)
 
                             If _CurrentUser.UserName = askgroup.UserName Then RightToUseFacility = True
 
