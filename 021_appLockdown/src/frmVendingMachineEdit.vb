@@ -175,7 +175,7 @@ Public Class frmVendingMachineEdit
 
         VMachine.VendingLocationID = cmbVendingLocations.SelectedItem.DataValue
         ' Machines saved from a warehouse user are marked as not onsite.
-        VMachine.IsOnsite = Not CBool(Globals.GlobalSettings.UserOptions.IsWarehouse)
+        VMachine.IsOnsite = Not Globals.GlobalSettings.UserOptions.IsWarehouse
 
         If (VMachine.IsNew) Then
             VMachine.DBNew()
