@@ -175,7 +175,7 @@ Partial Public Class ucVisitor
                 .DLState = _States(cmbDLState.SelectedIndex).Abbreviation
                 .DLIssueDate = If(dtDLDateIssued.Value Is Nothing, New Date(1900, 1, 1), CDate(dtDLDateIssued.Value))
                 .DLExpireDate = If(dtDLDateExpire.Value Is Nothing, New Date(1900, 1, 1), CDate(dtDLDateExpire.Value))
-                .FacilityID = CInt(GlobalSettings.CurrentFacility.FacilityID)
+                .FacilityID = GlobalSettings.CurrentFacility.FacilityID
                 .UserID = CInt(GlobalSettings.CurrentUser.UserID)
                 .DateUpdated = DateTime.Now
                 If _AddVisitorMode Then .DateAdded = DateTime.Now
