@@ -232,7 +232,7 @@ Partial Public Class frmLogin
         Catch e As Exception
             ' Any error in the LDAP path, including a missing site selection, ends here with a
             ' message, and the form stays open.
-            MessageBox.Show("Login Failed: " & e.Message.ToString, "Login Failed")
+            MessageBox.Show("Login Failed: " & e.Message, "Login Failed")
         End Try
 
     End Sub
