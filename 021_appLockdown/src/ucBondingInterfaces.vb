@@ -226,10 +226,10 @@ Public Class ucBondingInterfaces
                 Me.cmbSpillmanWS62PlusBondingDefaultBondAgency.Items.Add(p.EntityID, p.Name)
                 Me.cmbFileBasedDefaultBondAgency.Items.Add(p.EntityID, p.Name)
 
-                If (p.EntityID = CType(GlobalSettings.UserOptions.SpillmanWS62PlusBondingDefaultBondAgency, Long)) Then
+                If (p.EntityID = GlobalSettings.UserOptions.SpillmanWS62PlusBondingDefaultBondAgency) Then
                     cmbSpillmanWS62PlusBondingDefaultBondAgency.SelectedIndex = tName
                 End If
-                If (p.EntityID = CType(GlobalSettings.UserOptions.BondInterfaceFileDefaultBondAgency, Long)) Then
+                If (p.EntityID = GlobalSettings.UserOptions.BondInterfaceFileDefaultBondAgency) Then
                     cmbFileBasedDefaultBondAgency.SelectedIndex = tName
                 End If
             Next p
