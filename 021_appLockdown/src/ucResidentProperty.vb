@@ -207,7 +207,7 @@ Public Class ucResidentProperty
 
         For Each Group As PropertyGroup In _PropertyGroupList
             MenuItem = New MenuItem
-            MenuItem.Text = Group.GroupName.ToString.Trim
+            MenuItem.Text = Group.GroupName.Trim
             AddHandler MenuItem.Click, AddressOf CMenuClick
             lblView.ContextMenu.MenuItems.Add(MenuItem)
         Next
