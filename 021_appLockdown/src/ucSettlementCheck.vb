@@ -137,7 +137,7 @@ Public Class ucSettlementCheck
 
                             ' Both combos must have a selected item here. The To combo always
                             ' has at least the placeholder item.
-                            SettlementID = _SweepFund.CreateSettlement(DepositList, _SweepFund, _dctBalances, UcCheck1.Comment.ToString(), UcCheck1.PayTo.ToString(), cmbFromBankAccount.SelectedItem.DataValue.BankAccountID, "", "", cmbToBankAccount.SelectedItem.DataValue.BankAccountID,
+                            SettlementID = _SweepFund.CreateSettlement(DepositList, _SweepFund, _dctBalances, UcCheck1.Comment, UcCheck1.PayTo, cmbFromBankAccount.SelectedItem.DataValue.BankAccountID, "", "", cmbToBankAccount.SelectedItem.DataValue.BankAccountID,
                                                                        checkNumber, settlementType)
                             DepositTransactionList.DBFind(True, libLockdown.TransactionList.DBFindEnum.FindBySettlementID, SettlementID)
                             ' Only the first transaction of the settlement is printed as the
