@@ -42,7 +42,7 @@ Public Class frmRemoveInmateVisit
         End Get
         Set(ByVal Value As FinancialEntityList)
             Dim _DisplayResidents As New FinancialEntityList
-            _DisplayResidents = CType(Value, FinancialEntityList)
+            _DisplayResidents = Value
             ' The rows are copied into InmateList, so Residents must be set before Load binds the
             ' grid.
             _DisplayResidents.CopyInto(InmateList.BaseDataset, "", DataViewRowState.CurrentRows)
