@@ -575,8 +575,7 @@ Public Class frmDebitDisburse
     End Sub
 
     Private Sub cmbBankAccount_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbBankAccount.SelectionChanged
-        Dim Acct As BankAccount = CType(cmbBankAccount.Value, BankAccount)
-        _BankAccount = Acct
+        _BankAccount = CType(cmbBankAccount.Value, BankAccount)
         RaiseEvent BankAccountSelectionChanged()
     End Sub
 
