@@ -142,10 +142,9 @@ Public Class frmHelpDisplay
         Try
             Using mstream As IO.FileStream = New IO.FileStream(Filename, IO.FileMode.Open, IO.FileAccess.Read)
                 Using reader As IO.StreamReader = New IO.StreamReader(mstream)
-                    Dim str As String = reader.ReadToEnd
                     ' Assigning Rtf replaces the whole content and throws if the text is not RTF, so
                     ' plain-text files also end up as not found.
-                    Me.rtxtHelp.Rtf = str
+                    Me.rtxtHelp.Rtf = reader.ReadToEnd
                 End Using
             End Using
         Catch
