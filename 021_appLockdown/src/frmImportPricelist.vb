@@ -61,8 +61,7 @@ Public Class frmImportPricelist
     End Sub
 
     Private Sub cmdPriceListSelect_Click(sender As Object, e As EventArgs) Handles cmdPriceListSelect.Click
-        Dim strAppPath As String = OpenFileDialogPath("Select a Price List Import File", "", False, "", "Comma Separated Values(*.csv)|*.csv", "*.csv")
-        txtPriceListFile.Text = strAppPath
+        txtPriceListFile.Text = OpenFileDialogPath("Select a Price List Import File", "", False, "", "Comma Separated Values(*.csv)|*.csv", "*.csv")
     End Sub
 
     Private Sub CmdCancel_Click(sender As Object, e As EventArgs) Handles CmdCancel.Click
