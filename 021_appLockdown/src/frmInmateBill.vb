@@ -478,9 +478,8 @@ Public Class frmInmateBill
             ' longer exists, the form is left unchanged.
             list.DBFind(True, FinancialEntityList.DBFindEnum.EntityID, saved.EntityID)
             If list.Count > 0 Then
-                Dim payEntity As FinancialEntity = list(0)
 
-                Me.UcBill1.PayEntity = payEntity
+                Me.UcBill1.PayEntity = list(0)
                 Me.UcBill1.Amount = saved.Amount
                 Me.UcBill1.Comment = saved.Comment
 
