@@ -418,8 +418,7 @@ Public Class ucResidentDebtCollectionList
                 Else
                     ' Setting the export to one day before the last import makes the guard pass.
                     ' An import at noon on day 10 gives an export date of noon on day 9.
-                    Dim newExportDate As DateTime = Globals.GlobalSettings.UserOptions.LastTRIPImport().AddDays(-1)
-                    Globals.GlobalSettings.UserOptions.LastTRIPExport() = newExportDate
+                    Globals.GlobalSettings.UserOptions.LastTRIPExport() = Globals.GlobalSettings.UserOptions.LastTRIPImport().AddDays(-1)
                     MessageBox.Show("Debt collection is ready to be exported.", "Lockdown", MessageBoxButtons.OK)
                 End If
         End Select
