@@ -1023,9 +1023,8 @@ Partial Public Class Form1
                         MsgBox("Posting in Progress--Import Standard Vendor Products Disabled.")
                     Else
                         Dim tfio As New StandardVendorProductImport
-                        Dim strFileName As String = OpenFileDialogPath("Select a File to Import", "")
 
-                        tfio.FileName = strFileName
+                        tfio.FileName = OpenFileDialogPath("Select a File to Import", "")
                         Try
                             tfio.Import(TFFileIOBase.FileLockParameters.NoLock)
                             MessageBox.Show("Import Complete")
@@ -1295,8 +1294,7 @@ Partial Public Class Form1
                     ' resolve as before.
                     Dim strCurrentDirectory As String = Environment.CurrentDirectory
                     Try
-                        Dim strPdfFileName As String = OpenFileDialogPath("", Environment.CurrentDirectory, False, "", "HTM Order Files(*.htm)|*.htm", "*htm")
-                        _PdfOrderImport.InputFile = strPdfFileName
+                        _PdfOrderImport.InputFile = OpenFileDialogPath("", Environment.CurrentDirectory, False, "", "HTM Order Files(*.htm)|*.htm", "*htm")
                         If _PdfOrderImport.InputFile <> "" Then
                             Dim customerSelectDialog As New frmINVCustSelect
                             customerSelectDialog.ShowDialog()
