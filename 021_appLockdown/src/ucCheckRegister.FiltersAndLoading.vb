@@ -448,15 +448,15 @@ Partial Public Class ucCheckRegister
         Cursor.Current = Cursors.Default
     End Sub
     Private Sub LoadACHs(ByVal LoadTransHashes As Boolean)
-        Dim Temp As Integer = Globals.GlobalSettings.CashDrawer.BankAccountID
+        Dim BankAccountID As Integer = Globals.GlobalSettings.CashDrawer.BankAccountID
         Cursor.Current = Cursors.WaitCursor
         _ACHs = New TransactionList
         If cmbBankAccount.Items.Count > 1 Then
-            If cmbBankAccount.SelectedIndex >= 0 Then Temp = cmbBankAccount.SelectedItem.DataValue
+            If cmbBankAccount.SelectedIndex >= 0 Then BankAccountID = cmbBankAccount.SelectedItem.DataValue
         End If
         ' Unlike the other lists, ACHs are always queried by an account ID. With a single account
         ' the cash drawer's account is used instead of "0".
-        _ACHs.DBFind(True, TransactionList.DBFindEnum.ACHByBankAccountID, Temp)
+        _ACHs.DBFind(True, TransactionList.DBFindEnum.ACHByBankAccountID, BankAccountID)
         If LoadTransHashes = True Then 'True = Reconcile Mode is starting
             _AchHashes = _ACHs.BuildReconcileClearedTransHash
         End If
