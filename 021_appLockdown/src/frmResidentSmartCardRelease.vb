@@ -166,16 +166,16 @@ Public Class frmResidentSmartCardRelease
     ''' Appends one line to Errors for each missing choice. Returns False if any choice is missing.
     ''' </summary>
     Private Function IsValid(ByRef Errors As String) As Boolean
-        Dim Return1 As Boolean = True
+        Dim Valid As Boolean = True
         If cmbType.SelectedItem Is Nothing OrElse cmbType.SelectedIndex < 0 Then
-            Return1 = False
+            Valid = False
             Errors &= "You need to select a return type." & vbCrLf
         End If
         If cmbInventories.SelectedItem Is Nothing OrElse cmbInventories.SelectedIndex < 0 Then
-            Return1 = False
+            Valid = False
             Errors &= "You need to select an Inventory." & vbCrLf
         End If
-        Return Return1
+        Return Valid
     End Function
 
     Private Sub CmdClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdClose.Click
