@@ -63,15 +63,15 @@ Public Class frmMultiFundReport
         rpt.Accounts = Accounts
         rpt.Residents = Residents
         rpt.Title = "Resident Balances by Fund"
-        Dim Sub1 As String = String.Join(", ", Names)
+        Dim SubTitle As String = String.Join(", ", Names)
         If BankAccounts IsNot Nothing AndAlso BankAccounts.Count > 0 Then
             Dim Banks As New List(Of String)
             For Each b As BankAccount In BankAccounts
                 Banks.Add(b.AccountName)
             Next
-            Sub1 &= vbCrLf & String.Join(", ", Banks)
+            SubTitle &= vbCrLf & String.Join(", ", Banks)
         End If
-        rpt.SubTitle = Sub1
+        rpt.SubTitle = SubTitle
         ShowReport(Destination, rpt, "", 1)
     End Sub
 
