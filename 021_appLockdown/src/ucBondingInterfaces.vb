@@ -260,11 +260,11 @@ Public Class ucBondingInterfaces
         ' Each item's value is the enum's integer as text and its label is the name with
         ' underscores turned into spaces. Saving stores that text and loading compares it as an
         ' integer, so renumbering the enum changes what saved settings mean.
-        For Each foo As SpillmanWS62PlusBondingInterface.BondAgencyImportMethod In [Enum].GetValues(GetType(SpillmanWS62PlusBondingInterface.BondAgencyImportMethod))
-            Dim value As New Infragistics.Win.ValueListItem(CType(foo, Integer).ToString(), foo.ToString().Replace("_", " "))
+        For Each ImportMethod As SpillmanWS62PlusBondingInterface.BondAgencyImportMethod In [Enum].GetValues(GetType(SpillmanWS62PlusBondingInterface.BondAgencyImportMethod))
+            Dim value As New Infragistics.Win.ValueListItem(CType(ImportMethod, Integer).ToString(), ImportMethod.ToString().Replace("_", " "))
             cmbSpillmanWS62PlusBondingAgencyFrom.Items.Add(value)
 
-            If (CType(foo, Integer) = libLockdown.Globals.GlobalSettings.UserOptions.SpillmanWS62PlusBondingImportMethod) Then
+            If (CType(ImportMethod, Integer) = libLockdown.Globals.GlobalSettings.UserOptions.SpillmanWS62PlusBondingImportMethod) Then
                 cmbSpillmanWS62PlusBondingAgencyFrom.SelectedItem = value
             End If
         Next
