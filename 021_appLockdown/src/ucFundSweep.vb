@@ -313,7 +313,7 @@ Public Class ucFundSweep
 
     Private Sub CmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdClose.Click
         Dim X As New TFGlobals
-        X.MainForm.DisplayStack.CloseScreen(CType(Me, Windows.Forms.Control), False)
+        X.MainForm.DisplayStack.CloseScreen(Me, False)
     End Sub
 
     ''' <summary>
@@ -495,7 +495,7 @@ Public Class ucFundSweep
             ' closes.
             PrintReceipt(ViewPrintEnum.Print, lngTransID, False, False)
             Dim X As New TFGlobals
-            X.MainForm.DisplayStack.CloseScreen(CType(Me, Windows.Forms.Control), False)
+            X.MainForm.DisplayStack.CloseScreen(Me, False)
         Else
             MsgBox("Please select one or more funds before saving.", MsgBoxStyle.Exclamation, "Nothing selected")
         End If

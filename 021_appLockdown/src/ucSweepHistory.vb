@@ -74,7 +74,7 @@ Public Class ucSweepHistory
 #End Region
 #Region "Button Handlers"
     Private Sub CmdClose_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CmdClose.Click
-        CType(Me.ParentForm, Form1).DisplayStack.CloseScreen(CType(Me, Control), False)
+        CType(Me.ParentForm, Form1).DisplayStack.CloseScreen(Me, False)
     End Sub
 
     Private Sub cmdView_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdView.Click
