@@ -1483,7 +1483,7 @@ Partial Public Class frmUserOptions
             GlobalSettings.UserOptions.KioskPort = CType(nmKioskPort.Value, String)
             ' Throws on empty or non-numeric text, ending the save in the outer Catch.
             GlobalSettings.UserOptions.RemoteBookingKioskID = CType(RemoteBookingKioskID.Text, Integer)
-            GlobalSettings.UserOptions.EnableRemoteBooking = CType(EnableRemoteBooking.Checked, Boolean)
+            GlobalSettings.UserOptions.EnableRemoteBooking = EnableRemoteBooking.Checked
 
             ' Bill acceptor
             If cmbBillAcceptorPort.SelectedIndex >= 0 Then GlobalSettings.UserOptions.BillAcceptorPort = cmbBillAcceptorPort.SelectedItem.DataValue
@@ -2005,7 +2005,7 @@ Partial Public Class frmUserOptions
             'Set The Lattice Max Financial Interface Transaction ID
             GlobalSettings.UserOptions.PhoneLatticeMaxFinancialInterfaceID = CInt(nmMaxLatticeTransactionID.Value)
             'Set the toggle for all receipt print settings tab show So it has no more than 3 pages
-            GlobalSettings.UserOptions.IncludeMissingIDsInAllReceiptsReport = CBool(chkIncludeFailuresOnAllReceiptsReport.Checked)
+            GlobalSettings.UserOptions.IncludeMissingIDsInAllReceiptsReport = chkIncludeFailuresOnAllReceiptsReport.Checked
 
             ' An empty or missing LDN is stored as an empty string, never Nothing.
             If Not String.IsNullOrEmpty(txtReceiptPrinterLDN.Value) Then
