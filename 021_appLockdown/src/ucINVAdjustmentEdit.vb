@@ -473,10 +473,10 @@ NextIteration:
         uiex = cellelement
         rect = uiex.RectInsideBorders
 
-        x = CInt(rect.Location.X + gridDetails.Location.X)
-        y = CInt(rect.Location.Y + gridDetails.Location.Y)
-        w = CInt(rect.Width - 2)
-        h = CInt(rect.Height)
+        x = rect.Location.X + gridDetails.Location.X
+        y = rect.Location.Y + gridDetails.Location.Y
+        w = rect.Width - 2
+        h = rect.Height
 
         If cell.Column.Key = "PieceCost" Then
             nmAmount.SetBounds(x, y, w, h)
