@@ -258,7 +258,7 @@ Public Class ucBondPrinting
     ''' </summary>
     Private Sub RunReports(ByVal Destination As ViewPrintEnum)
 
-        Dim StartTime As DateTime
+        Dim EnteredTime As DateTime
 
         ' The wait form is closed in the Finally block, so a failing report still removes it.
         Dim frmWait As New frmWait
@@ -272,15 +272,15 @@ Public Class ucBondPrinting
             If IsDate(dtStartDate.Text) Then
                 ' The date text and the masked time text are joined and parsed together. With the
                 ' default times the range covers 12:00 AM to 11:59 PM.
-                StartTime = CDate(dtStartDate.Text & " " & tmFrom.Text.Trim)
+                EnteredTime = CDate(dtStartDate.Text & " " & tmFrom.Text.Trim)
                 ' Both ends go through MaxMinuteDate before being stored.
-                _StartDate = MaxMinuteDate(StartTime)
+                _StartDate = MaxMinuteDate(EnteredTime)
             Else
                 _StartDate = Date.Parse("1/1/1990")
             End If
             If IsDate(dtEndDate.Text) Then
-                StartTime = CDate(dtEndDate.Text & " " & tmTo.Text.Trim)
-                _EndDate = MaxMinuteDate(StartTime)
+                EnteredTime = CDate(dtEndDate.Text & " " & tmTo.Text.Trim)
+                _EndDate = MaxMinuteDate(EnteredTime)
             Else
                 _EndDate = Now()
             End If
