@@ -203,20 +203,20 @@ Public Class ucReleaseGroup2
     ''' </summary>
     Private Function NeedsToSettle(ByVal Resident As FinancialEntity) As Boolean
         'check to see if there is ability to pay, if an inmate needs this money to settle
-        Dim MM As Boolean = False
+        Dim MustSettle As Boolean = False
 
         If Resident.GetResidentAccountBalance(ResidentBalanceType.ResidentBalanceTypeEnum.Held, GlobalSettings.CashDrawer.BankAccountID) > 0 Or
            Resident.GetResidentAccountBalance(ResidentBalanceType.ResidentBalanceTypeEnum.Bail, GlobalSettings.CashDrawer.BankAccountID) > 0 Then
-            MM = True
+            MustSettle = True
         End If
 
-        If MM = False Then
+        If MustSettle = False Then
             If Resident.GetResidentAccountBalance(ResidentBalanceType.ResidentBalanceTypeEnum.Savings, _SavingsCashDrawer.BankAccountID) > 0 Then
-                MM = True
+                MustSettle = True
             End If
         End If
 
-        Return MM
+        Return MustSettle
     End Function
 
     Private Sub cmdRelease_Click(sender As System.Object, e As System.EventArgs) Handles cmdRelease.Click
