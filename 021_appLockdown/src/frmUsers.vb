@@ -203,7 +203,7 @@ Public Class frmUsers
     Private Sub cmdSave_Click1(sender As Object, e As EventArgs) Handles cmdSave.Click
         Try
 
-            Dim AUu As Boolean = False
+            Dim OtherAdminFound As Boolean = False
             Dim CidPass As Boolean = False
 
             If _CurrentUser Is Nothing Then
@@ -322,11 +322,11 @@ Public Class frmUsers
 
                     For Each TestUser As User In duptrip
                         If TestUser.IsAllowed(User.UserAccessFlag.IsAdmin) And TestUser.UserID <> _CurrentUser.UserID Then
-                            AUu = True
+                            OtherAdminFound = True
                         End If
                     Next
 
-                    If AUu = False Then
+                    If OtherAdminFound = False Then
                         MsgBox("There must be at least one administrator user for the system.", MsgBoxStyle.Critical)
                         Exit Sub
                     End If
