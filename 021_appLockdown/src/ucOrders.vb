@@ -57,11 +57,11 @@ Public Class ucOrders
             _Invoices.DBFind(InvoiceList.DBFindEnum.OrdersWithEntity, _Resident.EntityID)
             _Invoices.ActivateFilter("", "DateFinalized DESC", DataViewRowState.CurrentRows)
             For Each Inv In _Invoices
-                Dim vueI As New Infragistics.Win.ValueListItem
-                vueI.DisplayText = Inv.DateFinalized.ToShortDateString & " : " & Inv.Reference
+                Dim vli As New Infragistics.Win.ValueListItem
+                vli.DisplayText = Inv.DateFinalized.ToShortDateString & " : " & Inv.Reference
                 ' DisplayOriginalOrder reads this InvoiceID back from the selected item.
-                vueI.DataValue = Inv.InvoiceID
-                cmbInvoices.Items.Add(vueI)
+                vli.DataValue = Inv.InvoiceID
+                cmbInvoices.Items.Add(vli)
             Next
             If _Invoices.Count > 0 Then
                 cmbInvoices.SelectedIndex = 0
