@@ -172,19 +172,19 @@ Partial Public Class rptCashDrawer
         ' are shown.
         lngTotalItems = Me._CashItems + Me._CheckItems + Me._MoneyOrderItems + Me._OtherItems
         If Me._PettyCashDrawer IsNot Nothing Then
-            Dim yazoo As Integer
+            Dim lngBalanceChange As Integer
 
             ' This is the balance change already applied to the petty cash account. Subtracting it
             ' from the current balance gives the balance before these transactions. CInt throws
             ' OverflowException if the change is outside the Integer range.
-            yazoo = CInt(Me._AccountChanges.GetBalanceChangeByID(Me._PettyCashDrawer.PrimaryAccount.AccountID, True))
+            lngBalanceChange = CInt(Me._AccountChanges.GetBalanceChangeByID(Me._PettyCashDrawer.PrimaryAccount.AccountID, True))
 
             ' Example: balance 50000 and change 12000 give a beginning balance of 38000. With
             ' _TotalAmount 5000, the total is 43000. With 30000 counted in bills and 2000 in
             ' coins, the uncounted difference is 11000.
-            Me.lblBeginningBalance.Text = MoneyFormat(Me._PettyCashDrawer.PrimaryAccount.Balance - yazoo)
-            Me.lblTotalAmount.Text = MoneyFormat(Me._PettyCashDrawer.PrimaryAccount.Balance - yazoo + Me._TotalAmount)
-            Me.lblManual.Text = MoneyFormat((Me._PettyCashDrawer.PrimaryAccount.Balance - yazoo) + Me._TotalAmount - (Me._TotalCashDetail + Me._TotalCoinDetail))
+            Me.lblBeginningBalance.Text = MoneyFormat(Me._PettyCashDrawer.PrimaryAccount.Balance - lngBalanceChange)
+            Me.lblTotalAmount.Text = MoneyFormat(Me._PettyCashDrawer.PrimaryAccount.Balance - lngBalanceChange + Me._TotalAmount)
+            Me.lblManual.Text = MoneyFormat((Me._PettyCashDrawer.PrimaryAccount.Balance - lngBalanceChange) + Me._TotalAmount - (Me._TotalCashDetail + Me._TotalCoinDetail))
         Else
             Me.lblTotalAmount.Text = MoneyFormat(Me._TotalAmount)
             Me.lblManual.Text = MoneyFormat((Me._TotalAmount) - (Me._TotalCashDetail + Me._TotalCoinDetail))
