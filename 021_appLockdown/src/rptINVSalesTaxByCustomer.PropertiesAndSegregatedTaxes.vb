@@ -133,7 +133,7 @@ Partial Public Class rptINVSalesTaxByCustomer
                 Else
                     ' Customers with no price list (ID 0) are gathered by name and ID so they can
                     ' be dropped from the report.
-                    BuildNameList(CStr(_Customer.Name))
+                    BuildNameList(_Customer.Name)
                     BuildIDList(_Customer.EntityID)
                 End If
             Next _Customer
