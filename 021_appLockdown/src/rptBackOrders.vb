@@ -741,7 +741,7 @@ Public Class rptBackOrders
             ' Detail_Format reads them for the current product.
             Me._Accounts.Clear()
             For Each oLocation As FinancialEntity In Me._InventoryLocations
-                Me._Accounts.DBFindInventoryAccounts(False, CInt(_Product.ProductID), CInt(oLocation.EntityID))
+                Me._Accounts.DBFindInventoryAccounts(False, _Product.ProductID, CInt(oLocation.EntityID))
             Next
             eArgs.EOF = False
         Else
