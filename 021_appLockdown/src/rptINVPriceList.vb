@@ -302,7 +302,7 @@ Public Class rptINVPriceList
 
                     Next
 
-                    lblCost.Text = MoneyFormatShort(CInt(iTotalCost))
+                    lblCost.Text = MoneyFormatShort(iTotalCost)
                     lblSitePrice.Text = MoneyFormatShort(Price.SitePrice)
 
                     lblResidentPrice.Text = MoneyFormatShort(Price.ResidentPrice)
