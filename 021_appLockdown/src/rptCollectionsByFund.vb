@@ -906,7 +906,7 @@ Public Class rptCollectionsByFund
             curConvience = curTransaction
 
             ' find the Monthly or Late Fee transactions
-            If (curTransaction.Type = 4501) Then
+            If (curTransaction.Type = Transaction.TransactionType.BillPaymentVoid) Then
                 tempTransListByOrig.DBFind(True, TransactionList.DBFindEnum.TransactionByID, curTransaction.OrigTransactionID)
 
                 If (tempTransListByOrig.Count > 0) Then
