@@ -269,7 +269,7 @@ Public Class rptGeneralLedger
                 lblDetailBalanceDB.Text = ""
             End If
             ' Type 2000 rows show the check number; every other type shows the transaction ID.
-            If _Transaction.Type = 2000 Then
+            If _Transaction.Type = Transaction.TransactionType.Check Then
                 lblDetailNumber.Text = _Transaction.CheckNumber
             Else
                 lblDetailNumber.Text = _Transaction.TransactionID
@@ -372,7 +372,7 @@ Public Class rptGeneralLedger
                 ' For these bank-related account numbers, the sub-account group breaks on
                 ' BankAccountID instead of SubAccountKey, giving one sub-group per bank account.
                 Select Case _Account.AccountNumber
-                    Case 1000, 1050, 4100, 5100
+                    Case AccountList.AccountType.ASSET_BANK_ACCOUNT, AccountList.AccountType.ASSET_CASH_IN_TRANSIT, AccountList.AccountType.INCOME_BANK_ACCOUNT, AccountList.AccountType.EXPENSE_BANK_ACCOUNT
                         Fields("SubAccountKey").Value = _Account.BankAccountID
                     Case Else
                         Fields("SubAccountKey").Value = _Account.SubAccountKey
