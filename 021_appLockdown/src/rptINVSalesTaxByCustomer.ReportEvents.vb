@@ -46,8 +46,8 @@ Partial Public Class rptINVSalesTaxByCustomer
         ' The field _Customer serves as the loop variable, so after this loop it still holds the
         ' last customer until FetchData replaces it.
         For Each _Customer In _Customers
-            _CustomerCollectInvoices.DBFind(False, 72, _Customer.EntityID, 0, StartDate, EndDate)
-            _CustomerNonCollectInvoices.DBFind(False, 71, _Customer.EntityID, 0, StartDate, EndDate)
+            _CustomerCollectInvoices.DBFind(False, TransactionList.DBFindEnum.CustomerInvoicesPostedByEntityIDOnlyCollect, _Customer.EntityID, 0, StartDate, EndDate)
+            _CustomerNonCollectInvoices.DBFind(False, TransactionList.DBFindEnum.CustomerInvoicesPostedByEntityIDNoCollect, _Customer.EntityID, 0, StartDate, EndDate)
         Next
 
         'Collect details for collect invoices
@@ -56,14 +56,14 @@ Partial Public Class rptINVSalesTaxByCustomer
             ' transaction table, and the running count is left as it was.
             If Not oTransaction.IsVoided Then
                 'Get Inventory totals for items with the total collected flag.  @ #1
-                _CollectInventoryDetails.DBFind(False, 9, oTransaction.TransactionID)
+                _CollectInventoryDetails.DBFind(False, InventoryDetailList.DBFindEnum.ResidentSaleDetailsByTransactionID, oTransaction.TransactionID)
                 ' The count is compared with its value after the previous kept transaction to see
                 ' whether the first lookup added rows for this one; if it added none, the second
                 ' lookup is tried. This works only if DBFind with False adds to the existing rows
                 ' instead of replacing them. That is why the collection is cleared once before the
                 ' loop and never inside it.
                 If _CollectInventoryDetails.Count = LastTransactionCount Then
-                    _CollectInventoryDetails.DBFind(False, 8, oTransaction.TransactionID)
+                    _CollectInventoryDetails.DBFind(False, InventoryDetailList.DBFindEnum.InventorySaleDetailsByTransactionID, oTransaction.TransactionID)
                 End If
                 ' The transaction is recorded even when neither lookup added rows, so its ID still
                 ' appears in the IN list.
@@ -77,9 +77,9 @@ Partial Public Class rptINVSalesTaxByCustomer
         For Each oTransaction In _CustomerNonCollectInvoices
             If Not oTransaction.IsVoided Then
                 'Get Inventory totals for items with the not total collected flag.  @ #1
-                _NonCollectInventoryDetails.DBFind(False, 9, oTransaction.TransactionID)
+                _NonCollectInventoryDetails.DBFind(False, InventoryDetailList.DBFindEnum.ResidentSaleDetailsByTransactionID, oTransaction.TransactionID)
                 If _NonCollectInventoryDetails.Count = LastTransactionCount Then
-                    _NonCollectInventoryDetails.DBFind(False, 8, oTransaction.TransactionID)
+                    _NonCollectInventoryDetails.DBFind(False, InventoryDetailList.DBFindEnum.InventorySaleDetailsByTransactionID, oTransaction.TransactionID)
                 End If
                 Call BuildTransactionHash(oTransaction.PrimaryEntityID, oTransaction.TransactionID, _NonCollectTableOfTransactions)
                 LastTransactionCount = _NonCollectInventoryDetails.Count
@@ -202,8 +202,8 @@ Partial Public Class rptINVSalesTaxByCustomer
             ' to 0 and is used as the price list ID.
             iPriceListID = _CustomerPricesHash.Item(_Customer.EntityID)
 
-            _PriceList = _PriceLists.Find(1, iPriceListID)
-            oProductPrice = _CustPrices.Find(2, oProduct.ProductID, iPriceListID)
+            _PriceList = _PriceLists.Find(PriceListList.FindEnum.ByID, iPriceListID)
+            oProductPrice = _CustPrices.Find(ProductPriceList.FindEnum.ByProductIDAndPriceList, oProduct.ProductID, iPriceListID)
 
             ' This check comes before the zero-total tests below. A missing product price
             ' therefore stops the report even for a product this customer never bought.
@@ -515,7 +515,7 @@ Partial Public Class rptINVSalesTaxByCustomer
 
             oCustDetail = oCustomer.GetCustomerDetail
             iPriceListID = _CustomerPricesHash.Item(oCustomer.EntityID)
-            _PriceList = _PriceLists.Find(1, iPriceListID)
+            _PriceList = _PriceLists.Find(PriceListList.FindEnum.ByID, iPriceListID)
 
             Dim iTotalNonCollectTaxableSales As Integer = 0
             Dim iTotalNonCollectTax1 As Integer = 0
