@@ -322,7 +322,7 @@ Public Class rptINVVendorProductSales
 
             Dim TotalChange As Integer = 0
             For Each Account As Account In _ProductAccounts
-                If Account.AccountNumber = 99500 And Account.SubAccountKey = _Product.ProductID Then
+                If Account.AccountNumber = AccountList.AccountType.INVENTORY_QTY_CUSTOMER_SALES And Account.SubAccountKey = _Product.ProductID Then
                     TotalChange += _AccountChanges.GetBalanceChangeByID(Account.AccountID, Account.IsDebitBalance)
                 End If
             Next
