@@ -419,7 +419,7 @@ Public Class rptISBABalancing
             _BankAccount.LoadAccounts()
             Dim acc As Account
             For Each acc In _Accounts
-                If acc.AccountNumber = 1100 Or acc.AccountNumber = 1050 Then
+                If acc.AccountNumber = AccountList.AccountType.ASSET_CASH_DRAWER Or acc.AccountNumber = AccountList.AccountType.ASSET_CASH_IN_TRANSIT Then
                     ' Subtracting the changes made after SinceDate from the current balance gives
                     ' the balance as of SinceDate. For example, 5,000 now minus 1,200 of later
                     ' changes gives 3,800.
