@@ -223,9 +223,9 @@ Partial Public Class rptINVCustomerSaleCommission
         Next
 
         'Residents
-        Dim lProductID As Long
-        Dim lActiveProductID As Long
-        Dim lActiveProductGroupID As Long
+        Dim lSubTotal As Long
+        Dim lTaxes As Long
+        Dim lTotal As Long
         Dim lQuantity As Long
         Dim iPrice As Integer
 
@@ -237,11 +237,11 @@ Partial Public Class rptINVCustomerSaleCommission
         End If
 
         For Each ProductPrice As ProductPrice In _CustomerProductPrices
-            ' Total sales come back in lActiveProductGroupID and the separately collected tax in
-            ' lActiveProductID. lQuantity drives the exempt amounts.
-            NonCollectSalesDetail.GetResidentTotals("ProductID = " & ProductPrice.ProductID, lProductID, lActiveProductID, lActiveProductGroupID, lQuantity, True)
-            Dim iProductTotal As Integer = CInt(lActiveProductGroupID)
-            Dim iProductTotalQuantity = CInt(lActiveProductID)
+            ' Total sales come back in lTotal and the separately collected tax in
+            ' lTaxes. lQuantity drives the exempt amounts.
+            NonCollectSalesDetail.GetResidentTotals("ProductID = " & ProductPrice.ProductID, lSubTotal, lTaxes, lTotal, lQuantity, True)
+            Dim iProductTotal As Integer = CInt(lTotal)
+            Dim iProductTaxes = CInt(lTaxes)
             Dim iTaxExemptAmount As Integer
             ' A product taxable under any of the four taxes has only quantity × TaxExemptAmount
             ' exempt. Otherwise its whole total is exempt and its taxable amount is 0. For
@@ -250,7 +250,7 @@ Partial Public Class rptINVCustomerSaleCommission
             If ProductPrice.IsTaxable OrElse ProductPrice.IsTaxable2 OrElse ProductPrice.IsTaxable3 OrElse ProductPrice.IsTaxable4 Then
                 iTaxExemptAmount = CInt(lQuantity * ProductPrice.TaxExemptAmount)
             Else
-                iTaxExemptAmount = CInt(lActiveProductGroupID)
+                iTaxExemptAmount = CInt(lTotal)
             End If
             Dim iExemptAmount = CInt(lQuantity * ProductPrice.ExemptAmount)
             ' Taxable + tax-exempt always equals the product total. The footer relies on this when
@@ -262,7 +262,7 @@ Partial Public Class rptINVCustomerSaleCommission
             If _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.MarkupPercentageAndTax OrElse _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.MarkonPercentageAndTax OrElse _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.CopySitePriceToAllAndTax OrElse _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.SiteMarkonPercentageAndTaxAndResMarkupAndTax Then
                 iBasePrice = _CustomerDetail.GetBasePrice(ProductPrice, iTaxableAmount)
             Else
-                iBasePrice = lActiveProductGroupID
+                iBasePrice = lTotal
             End If
             ' A product taxable under several taxes adds its base price to each of those buckets,
             ' so the buckets together can exceed taxable sales.
@@ -274,23 +274,23 @@ Partial Public Class rptINVCustomerSaleCommission
             _CustomerTaxableSalesNonCollect += iTaxableAmount
             _CustomerTaxExemptSalesNonCollect += iTaxExemptAmount
             _CustomerNonProfitSalesNonCollect += iExemptAmount
-            _CustomerTaxCollectedSeparatelyNonCollect += iProductTotalQuantity
+            _CustomerTaxCollectedSeparatelyNonCollect += iProductTaxes
 
             ' Collect sales repeat the same steps, using the Web flags and the Web base price.
-            CollectSalesDetail.GetResidentTotals("ProductID = " & ProductPrice.ProductID, lProductID, lActiveProductID, lActiveProductGroupID, lQuantity, True)
-            iProductTotal = CInt(lActiveProductGroupID)
-            iProductTotalQuantity = CInt(lActiveProductID)
+            CollectSalesDetail.GetResidentTotals("ProductID = " & ProductPrice.ProductID, lSubTotal, lTaxes, lTotal, lQuantity, True)
+            iProductTotal = CInt(lTotal)
+            iProductTaxes = CInt(lTaxes)
             If ProductPrice.WebTaxable OrElse ProductPrice.WebTaxable2 OrElse ProductPrice.WebTaxable3 OrElse ProductPrice.WebTaxable4 Then
                 iTaxExemptAmount = CInt(lQuantity * ProductPrice.TaxExemptAmount)
             Else
-                iTaxExemptAmount = CInt(lActiveProductGroupID)
+                iTaxExemptAmount = CInt(lTotal)
             End If
             iExemptAmount = CInt(lQuantity * ProductPrice.ExemptAmount)
             iTaxableAmount = iProductTotal - iTaxExemptAmount
             If _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.MarkupPercentageAndTax OrElse _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.MarkonPercentageAndTax OrElse _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.CopySitePriceToAllAndTax OrElse _PriceList.MarkupMethod = PriceList.MarkupMethodEnum.SiteMarkonPercentageAndTaxAndResMarkupAndTax Then
                 iBasePrice = _CustomerDetail.GetBasePriceWeb(ProductPrice, iTaxableAmount)
             Else
-                iBasePrice = lActiveProductGroupID
+                iBasePrice = lTotal
             End If
             If ProductPrice.WebTaxable Then _CustomerTax1Collect = _CustomerTax1Collect + iBasePrice
             If ProductPrice.WebTaxable2 Then _CustomerTax2Collect = _CustomerTax2Collect + iBasePrice
@@ -300,7 +300,7 @@ Partial Public Class rptINVCustomerSaleCommission
             _CustomerTaxableSalesCollect += iTaxableAmount
             _CustomerTaxExemptSalesCollect += iTaxExemptAmount
             _CustomerNonProfitSalesCollect += iExemptAmount
-            _CustomerTaxCollectedSeparatelyCollect += iProductTotalQuantity
+            _CustomerTaxCollectedSeparatelyCollect += iProductTaxes
         Next
     End Sub
 
