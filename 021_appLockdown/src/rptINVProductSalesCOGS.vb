@@ -425,7 +425,7 @@ Public Class rptINVProductSalesCOGS
                 If iSalesIncome Then
                     ' Cost 600 on sales 1000 prints "60.00%". The "###.00" format drops the
                     ' leading zero, so 0.5 prints ".50%".
-                    lblCOGS.Text = CType(iCost / iSalesIncome * 100, Double).ToString("###.00") & "%"
+                    lblCOGS.Text = (iCost / iSalesIncome * 100).ToString("###.00") & "%"
                 Else
                     lblCOGS.Text = ""
                 End If
@@ -475,7 +475,7 @@ Public Class rptINVProductSalesCOGS
         lblTotalSales.Text = MoneyFormatShort(_TotalSales)
         lblTotalCost.Text = MoneyFormatShort(_TotalCost)
         If _TotalSales Then
-            lblTotalPercent.Text = CType(_TotalCost / _TotalSales * 100, Double).ToString("###.00") & "%"
+            lblTotalPercent.Text = (_TotalCost / _TotalSales * 100).ToString("###.00") & "%"
         Else
             lblTotalPercent.Text = ""
         End If
