@@ -130,7 +130,7 @@ Public Class rptDailyCashDrawer
     Private Sub Detail_Format(sender As Object, e As EventArgs) Handles Detail.Format
         Dim iTotalDailyItems As Int32
 
-        iTotalDailyItems = CInt(_DailyCashItems + _DailyCheckItems + _DailyMoneyOrderItems + _DailyOtherItems)
+        iTotalDailyItems = _DailyCashItems + _DailyCheckItems + _DailyMoneyOrderItems + _DailyOtherItems
         If _Transaction IsNot Nothing Then
             lblDailyTotalCash.Text = MoneyFormat(_DailyTotalAmount)
             lblDailyCashItems.Text = CStr(_DailyCashItems)
