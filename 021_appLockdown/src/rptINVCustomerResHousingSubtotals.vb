@@ -117,7 +117,7 @@ Public Class rptINVCustomerResHousingSubtotals
     End Sub
 
     Private Sub rptTransactions_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.ReportStart
-        Dim lItemCount, lQuantity, lUnitPrice, lWholesale As Long
+        Dim lSubTotal, lTaxes, lTotal, lItemCount As Long
 
         _iPageNumber = 0
         FormatHeader(ReportHeader)
@@ -139,7 +139,7 @@ Public Class rptINVCustomerResHousingSubtotals
                     lFilter = lFilter & " OR CustomerEntityID = " & Resident.CustomerEntityID()
                 End If
             Next
-            _InvoiceDetails.GetResidentTotals(lFilter, lItemCount, lQuantity, lUnitPrice, lWholesale, True)
+            _InvoiceDetails.GetResidentTotals(lFilter, lSubTotal, lTaxes, lTotal, lItemCount, True)
 
             ' This merges only consecutive residents with the same Location1. It relies on the
             ' Location1-first sort set in Invoices, so that each location forms one run. _SubTotal
@@ -148,14 +148,14 @@ Public Class rptINVCustomerResHousingSubtotals
                 ' _LocationSums is a structure, so the ArrayList holds a copy. It must be read
                 ' out, changed and stored back at index cp, or the update is lost.
                 _SubTotal = _SubTotals(cp)
-                _SubTotal.Sum += lUnitPrice
+                _SubTotal.Sum += lTotal
                 ' Orders counts distinct residents at the location, not invoices. Likewise
                 ' _NumOrders counts residents.
                 _SubTotal.Orders += 1
                 _SubTotals(cp) = _SubTotal
             Else
                 _SubTotal.location = _Resident.Location1
-                _SubTotal.Sum = lUnitPrice
+                _SubTotal.Sum = lTotal
                 _SubTotal.Orders = 1
                 ' cp remembers the index of the group just added, so the following residents at
                 ' the same location update that entry.
@@ -163,7 +163,7 @@ Public Class rptINVCustomerResHousingSubtotals
                 _SubTotals.Add(_SubTotal)
             End If
             _InvoiceDetails.DeactivateFilter()
-            _TotalAmount += lUnitPrice
+            _TotalAmount += lTotal
             _NumOrders += 1
         Next
         _SubTotalEnumerator = _SubTotals.GetEnumerator
