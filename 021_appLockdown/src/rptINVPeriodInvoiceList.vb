@@ -714,11 +714,11 @@ Public Class rptINVPeriodInvoiceList
         Dim iNonComSalesPrice As Long
         Dim iNonComSalesTax As Long
         Dim iNonComTotal As Long
-        Dim iNonComTax As Long
+        Dim iNonComQty As Long
         Dim iComSalesPrice As Long
         Dim iComSalesTax As Long
         Dim iComTotal As Long
-        Dim iComTax As Long
+        Dim iComQty As Long
         Dim iWholesalePrice As Long
         Dim iWholesaleTax As Long
         Dim iWholesaleTotal As Long
@@ -731,8 +731,8 @@ Public Class rptINVPeriodInvoiceList
 
             ' Lines whose vendor price equals the resident price count as non-commissionable.
             ' Lines whose prices differ count as commissionable.
-            _InventoryDetails.GetResidentTotals("VendorPrice = ResidentPrice", iNonComSalesPrice, iNonComSalesTax, iNonComTotal, iNonComTax, True)
-            _InventoryDetails.GetResidentTotals("VendorPrice <> ResidentPrice", iComSalesPrice, iComSalesTax, iComTotal, iComTax, True)
+            _InventoryDetails.GetResidentTotals("VendorPrice = ResidentPrice", iNonComSalesPrice, iNonComSalesTax, iNonComTotal, iNonComQty, True)
+            _InventoryDetails.GetResidentTotals("VendorPrice <> ResidentPrice", iComSalesPrice, iComSalesTax, iComTotal, iComQty, True)
             ' The wholesale total uses the same commissionable filter, so it can be subtracted
             ' from iComSalesPrice.
             _InventoryDetails.GetWholesaleTotals("VendorPrice <> ResidentPrice", iWholesalePrice, iWholesaleTax, iWholesaleTotal, iWholesaleQty, True)
