@@ -209,8 +209,8 @@ Public Class rptINVMasterInvoice
 		Dim TotalReverse2County As Int64
 		Dim Amount As Int64
 		Dim TaxAmount As Int64
-		Dim StateCourtCost As Int64
-		Dim SecondCourtCost As Int64
+		Dim TotalAmount As Int64
+		Dim ItemCount As Int64
 		Dim TotalCount As Int64
 		Dim CustomerDetails As libLockdown.CustomerDetail
 		Dim PriceList As libLockdown.PriceList
@@ -250,22 +250,22 @@ Public Class rptINVMasterInvoice
 				' Wholesale totals are used when there is no price list or the customer is set to
 				' wholesale on invoice.
 				If PriceList Is Nothing OrElse CustomerDetails.IsWholesaleOnInvoice Then
-					_InventoryDetails.GetWholesaleTotals("", Amount, TaxAmount, StateCourtCost, SecondCourtCost, True)
+					_InventoryDetails.GetWholesaleTotals("", Amount, TaxAmount, TotalAmount, ItemCount, True)
 				Else
 					If PriceList.IsTaxable Then
-						_InventoryDetails.GetResidentTotals("", Amount, TaxAmount, StateCourtCost, SecondCourtCost, True)
+						_InventoryDetails.GetResidentTotals("", Amount, TaxAmount, TotalAmount, ItemCount, True)
 					Else
 						Amount = 0
 						TaxAmount = 0
-						StateCourtCost = 0
-						SecondCourtCost = 0
+						TotalAmount = 0
+						ItemCount = 0
 						Commissions = 0
 						Fees = 0
-						' In this branch StateCourtCost collects the line totals and
-						' SecondCourtCost the quantities ordered.
+						' In this branch TotalAmount collects the line totals and
+						' ItemCount the quantities ordered.
 						For Each InventoryDetail As libLockdown.InventoryDetail In _InventoryDetails
 							If InventoryDetail.Type = libLockdown.InventoryDetail.InventoryDetailType.Unspecified Then
-								StateCourtCost += InventoryDetail.ResidentTotalAmount
+								TotalAmount += InventoryDetail.ResidentTotalAmount
 								Dim SubTotal As Double = 0
 								Dim TaxTotal As Double = 0
 								Dim Coms As Double = 0
@@ -299,9 +299,9 @@ Public Class rptINVMasterInvoice
 								End If
 							Else
 								Amount += CType(InventoryDetail.VendorPrice * InventoryDetail.QtyOrdered, Int64)
-								StateCourtCost += CType(InventoryDetail.VendorPrice * InventoryDetail.QtyOrdered, Int64)
+								TotalAmount += CType(InventoryDetail.VendorPrice * InventoryDetail.QtyOrdered, Int64)
 							End If
-							SecondCourtCost += InventoryDetail.QtyOrdered
+							ItemCount += InventoryDetail.QtyOrdered
 						Next
 						' CLng rounds halves to even, so 2.5 becomes 2 and 3.5 becomes 4.
 						Amount += CLng(Commissions)
@@ -309,21 +309,21 @@ Public Class rptINVMasterInvoice
 					End If
 				End If
 
-				TotalCount += SecondCourtCost
+				TotalCount += ItemCount
 
 				If _Invoice.WriteAmount > 0 Then
-					TotalWriteTaxCount += StateCourtCost
+					TotalWriteTaxCount += TotalAmount
 					TotalWriteCount += TaxAmount
 					TotalWriteAmount += Amount
 				Else
-					TotalReverse2County -= StateCourtCost
+					TotalReverse2County -= TotalAmount
 					TotalReverseAmount -= TaxAmount
 					TotalWrite2County -= Amount
 				End If
 				' These sums run across every customer formatted so far. Nothing here resets them,
 				' so each GroupFooter1 prints the running sum.
 				_CompleteTax += TaxAmount
-				_CompleteTotal += StateCourtCost
+				_CompleteTotal += TotalAmount
 
 			Next
 
