@@ -1445,17 +1445,17 @@ Public Class rptINVCustomerProductInvoice
         Dim Qty As Long
         Dim ResidentTotal As Double
         Dim CustomerFE As FinancialEntity
-        Dim TotalpagesCredit As Long
+        Dim TaxExemptTotal As Long
         Dim CurrentPriceList As PriceList
         Dim ProductSubTotal As Double
-        Dim Amount As Double
-        Dim UnitPrice As Double
-        Dim ProductTax As Double
-        Dim Mschedule As Integer
-        Dim Mwap As Integer
-        Dim Msvo As Integer
-        Dim Mdd As Integer
-        Dim ResidentTaxAmt As Double
+        Dim TaxAmount1 As Double
+        Dim TaxAmount2 As Double
+        Dim TaxAmount3 As Double
+        Dim Tax3Total As Integer
+        Dim Tax2Total As Integer
+        Dim Tax1Total As Integer
+        Dim Tax4Total As Integer
+        Dim TaxAmount4 As Double
         Dim HasPrice As Boolean = False
 
         CustomerFE = _Customers.Find(_Invoice.PrimaryEntityID)
@@ -1517,17 +1517,17 @@ Public Class rptINVCustomerProductInvoice
 
 
                 Else
-                    ' Cleared before the call so credit from the previous product does not carry
-                    ' into this subtotal.
-                    TotalpagesCredit = 0
+                    ' Cleared before the call so the tax-exempt total from the previous product does
+                    ' not carry into this subtotal.
+                    TaxExemptTotal = 0
 
                     Dim ProductPrice As ProductPrice = _ProductPrices.Find(ProductPriceList.FindEnum.ByProductIDAndPriceList, _Product.ProductID, CurrentPriceList.PriceListID)
 
-                    _InventoryDetails.GetResidentTotalsPerProductCalculateTax("ProductID = " & _Product.ProductID, ResidentTotal, Qty, Msvo, Mwap, Mschedule, Mdd, 0, TotalpagesCredit, ProductPrice, _Invoice.Detail.IsCollect, _CustomerDetail, ProductSubTotal, Amount, UnitPrice, ProductTax, ResidentTaxAmt)
-                    ' The line subtotal is the credit plus the product subtotal. The line tax is
+                    _InventoryDetails.GetResidentTotalsPerProductCalculateTax("ProductID = " & _Product.ProductID, ResidentTotal, Qty, Tax1Total, Tax2Total, Tax3Total, Tax4Total, 0, TaxExemptTotal, ProductPrice, _Invoice.Detail.IsCollect, _CustomerDetail, ProductSubTotal, TaxAmount1, TaxAmount2, TaxAmount3, TaxAmount4)
+                    ' The line subtotal is the tax-exempt total plus the product subtotal. The line tax is
                     ' the sum of the four tax-related outputs of the call.
-                    SubTotal = TotalpagesCredit + ProductSubTotal
-                    Tax = Amount + UnitPrice + ProductTax + ResidentTaxAmt
+                    SubTotal = TaxExemptTotal + ProductSubTotal
+                    Tax = TaxAmount1 + TaxAmount2 + TaxAmount3 + TaxAmount4
 
                 End If
                 If Qty <> 0 Then
