@@ -160,10 +160,9 @@ Public Class rptINVCustomerPeriodInvoice
         DetailGrandTotalTotal = 0
         For Each tempCustomerInvoice In CustomerInvoices
             ' These are passed by position to the totals methods. The first feeds the subtotal,
-            ' the second feeds the tax line, and the third feeds the tax-inclusive total, whatever
-            ' their names suggest.
+            ' the second feeds the tax line, and the third feeds the tax-inclusive total.
+            Dim DetailSubTotal As Long = 0
             Dim DetailTaxTotal As Long = 0
-            Dim DetailDiscountsTotal As Long = 0
             Dim DetailTotal As Long = 0
             Dim DetailCriteria As String = String.Format("TransactionID = {0} AND Type = 5", tempCustomerInvoice.TransactionID)
             ' The filter is reset for every invoice. Type 5 rows are tried first, and Type 4 rows
@@ -177,10 +176,10 @@ Public Class rptINVCustomerPeriodInvoice
                 _InventoryDetails.ActivateFilter(DetailCriteria, "", DataViewRowState.CurrentRows)
             End If
             If PriceList Is Nothing OrElse bIsWholesaleOnInvoice Then
-                _InventoryDetails.GetWholesaleTotals(DetailCriteria, DetailTaxTotal, DetailDiscountsTotal, DetailTotal, 0, True)
+                _InventoryDetails.GetWholesaleTotals(DetailCriteria, DetailSubTotal, DetailTaxTotal, DetailTotal, 0, True)
             Else
                 If PriceList.IsTaxable Then
-                    _InventoryDetails.GetResidentTotals(DetailCriteria, DetailTaxTotal, DetailDiscountsTotal, DetailTotal, 0, True)
+                    _InventoryDetails.GetResidentTotals(DetailCriteria, DetailSubTotal, DetailTaxTotal, DetailTotal, 0, True)
                 Else
                     Dim ItemSubtotal As Double = 0
                     Dim ItemTaxTotal As Double = 0
@@ -233,19 +232,19 @@ Public Class rptINVCustomerPeriodInvoice
                         Else
                             ' Lines other than accounts receivable count at vendor price in both
                             ' the subtotal and the total, with no tax.
-                            DetailTaxTotal += tempInvoiceDetailItem.VendorPrice * tempInvoiceDetailItem.QtyOrdered
+                            DetailSubTotal += tempInvoiceDetailItem.VendorPrice * tempInvoiceDetailItem.QtyOrdered
                             DetailTotal += tempInvoiceDetailItem.VendorPrice * tempInvoiceDetailItem.QtyOrdered
                         End If
                     Next tempInvoiceDetailItem
                     ' Rounding happens once per invoice, after the doubles are summed. CLng rounds
                     ' halves to even, so 2.5 becomes 2 and 3.5 becomes 4.
-                    DetailTaxTotal += CLng(ItemSubtotal)
-                    DetailDiscountsTotal += CLng(ItemTaxTotal)
+                    DetailSubTotal += CLng(ItemSubtotal)
+                    DetailTaxTotal += CLng(ItemTaxTotal)
                 End If
             End If
 
-            DetailGrandTotal += DetailTaxTotal
-            DetailGrandTaxTotal += DetailDiscountsTotal
+            DetailGrandTotal += DetailSubTotal
+            DetailGrandTaxTotal += DetailTaxTotal
             DetailGrandTotalTotal += DetailTotal
         Next tempCustomerInvoice
 
