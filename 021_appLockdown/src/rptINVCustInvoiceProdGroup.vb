@@ -178,10 +178,10 @@ Public Class rptINVCustInvoiceProdGroup
         If _ProductGroup Is Nothing Then Exit Sub
         If _Product Is Nothing Then Exit Sub
 
-        Dim lWholesalePrice As Long, lPrice As Long, lTax As Long, lQty As Long, iResTotal As Integer,
+        Dim lWholesalePrice As Long, lTax As Long, lTotal As Long, lQty As Long, iResTotal As Integer,
             iResTax As Integer, iResQty As Integer, iResPrice As Integer
 
-        _InvoiceDetails.GetWholesaleTotals("ProductID = " & _Product.ProductID, lWholesalePrice, lPrice, lTax, lQty, True)
+        _InvoiceDetails.GetWholesaleTotals("ProductID = " & _Product.ProductID, lWholesalePrice, lTax, lTotal, lQty, True)
         _InvoiceDetails.GetResidentTotals("ProductID = " & _Product.ProductID, iResTotal, iResTax, iResQty, iResPrice, True)
 
         ' Limits For Each and index 0 below to this product's invoice rows. The filter is removed
@@ -208,7 +208,7 @@ Public Class rptINVCustInvoiceProdGroup
 
             lblPrice.Text = MoneyFormat(iPrice)
             lblExtendedPrice.Text = MoneyFormat(lWholesalePrice)
-            lblTax.Text = MoneyFormat(lPrice)
+            lblTax.Text = MoneyFormat(lTax)
 
             If iResTotal Then
                 lblResPrice.Text = MoneyFormat(_InvoiceDetails(0).ResidentPrice)
@@ -221,12 +221,12 @@ Public Class rptINVCustInvoiceProdGroup
             ' These sums are added only when a row is shown. The group and report footers print
             ' them and reset them to zero.
             _TotalPrice += lWholesalePrice
-            _TotalTax += lPrice
+            _TotalTax += lTax
             _TotalQty += lQty
             _TotalResPrice += iResTotal
 
             _GroupTotalPrice += lWholesalePrice
-            _GroupTotalTax += lPrice
+            _GroupTotalTax += lTax
             _GroupTotalQty += lQty
             _GroupTotalResPrice += iResTotal
 
