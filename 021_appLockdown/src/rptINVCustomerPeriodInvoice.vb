@@ -189,17 +189,17 @@ Public Class rptINVCustomerPeriodInvoice
                             ' The third accumulator takes the resident total amount as is; only
                             ' the subtotal and tax are split out below.
                             DetailTotal += tempInvoiceDetailItem.ResidentTotalAmount
-                            Dim WebTaxOne As Double = 0
-                            Dim WebTaxTwo As Double = 0
-                            Dim WebTaxThree As Double = 0
-                            Dim WebTaxFour As Double = 0
-                            Dim NonTaxable As Double = 0
+                            Dim WebBasePrice As Double = 0
+                            Dim WebTax1 As Double = 0
+                            Dim WebTax2 As Double = 0
+                            Dim WebTax3 As Double = 0
+                            Dim WebTax4 As Double = 0
 
-                            Dim Taxone As Double = 0
-                            Dim TaxTwo As Double = 0
-                            Dim TaxThree As Double = 0
-                            Dim TaxFour As Double = 0
-                            Dim TaxExempt As Double = 0
+                            Dim BasePrice As Double = 0
+                            Dim Tax1 As Double = 0
+                            Dim Tax2 As Double = 0
+                            Dim Tax3 As Double = 0
+                            Dim Tax4 As Double = 0
                             Dim ProductPrice As ProductPrice = _ProductPrices.Find(ProductPriceList.FindEnum.ByProductIDAndPriceList, tempInvoiceDetailItem.ProductID, PriceList.PriceListID)
                             ' Collect invoices are tested against the web tax flags and the web
                             ' base-price split; other invoices use the regular flags and split.
@@ -213,18 +213,18 @@ Public Class rptINVCustomerPeriodInvoice
                                     ' passed to the split. The first split output joins the
                                     ' subtotal and the other four join the tax.
                                     ItemSubtotal += tempInvoiceDetailItem.QtyOrdered * ProductPrice.TaxExemptAmount
-                                    CustomerDetail.GetBasePriceWeb(ProductPrice, (tempInvoiceDetailItem.ResidentPrice - ProductPrice.TaxExemptAmount) * tempInvoiceDetailItem.QtyOrdered, 0, 0, 0, 0, WebTaxOne, WebTaxTwo, WebTaxThree, WebTaxFour, NonTaxable)
-                                    ItemSubtotal += WebTaxOne
-                                    ItemTaxTotal += WebTaxTwo + WebTaxThree + WebTaxFour + NonTaxable
+                                    CustomerDetail.GetBasePriceWeb(ProductPrice, (tempInvoiceDetailItem.ResidentPrice - ProductPrice.TaxExemptAmount) * tempInvoiceDetailItem.QtyOrdered, 0, 0, 0, 0, WebBasePrice, WebTax1, WebTax2, WebTax3, WebTax4)
+                                    ItemSubtotal += WebBasePrice
+                                    ItemTaxTotal += WebTax1 + WebTax2 + WebTax3 + WebTax4
                                 Else
                                     ItemSubtotal += tempInvoiceDetailItem.ResidentPrice * tempInvoiceDetailItem.QtyOrdered
                                 End If
                             Else
                                 If ProductPrice.IsTaxable OrElse ProductPrice.IsTaxable2 OrElse ProductPrice.IsTaxable3 OrElse ProductPrice.IsTaxable4 Then
                                     ItemSubtotal += tempInvoiceDetailItem.QtyOrdered * ProductPrice.TaxExemptAmount
-                                    CustomerDetail.GetBasePrice(ProductPrice, (tempInvoiceDetailItem.ResidentPrice - ProductPrice.TaxExemptAmount) * tempInvoiceDetailItem.QtyOrdered, 0, 0, 0, 0, Taxone, TaxTwo, TaxThree, TaxFour, TaxExempt)
-                                    ItemSubtotal += Taxone
-                                    ItemTaxTotal += TaxTwo + TaxThree + TaxFour + TaxExempt
+                                    CustomerDetail.GetBasePrice(ProductPrice, (tempInvoiceDetailItem.ResidentPrice - ProductPrice.TaxExemptAmount) * tempInvoiceDetailItem.QtyOrdered, 0, 0, 0, 0, BasePrice, Tax1, Tax2, Tax3, Tax4)
+                                    ItemSubtotal += BasePrice
+                                    ItemTaxTotal += Tax1 + Tax2 + Tax3 + Tax4
                                 Else
                                     ItemSubtotal += tempInvoiceDetailItem.ResidentPrice * tempInvoiceDetailItem.QtyOrdered
                                 End If
