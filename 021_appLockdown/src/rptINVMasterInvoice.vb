@@ -267,10 +267,10 @@ Public Class rptINVMasterInvoice
 							If InventoryDetail.Type = libLockdown.InventoryDetail.InventoryDetailType.Unspecified Then
 								TotalAmount += InventoryDetail.ResidentTotalAmount
 								Dim SubTotal As Double = 0
-								Dim TaxTotal As Double = 0
-								Dim Coms As Double = 0
-								Dim Fds As Double = 0
-								Dim CityCts As Double = 0
+								Dim Tax1 As Double = 0
+								Dim Tax2 As Double = 0
+								Dim Tax3 As Double = 0
+								Dim Tax4 As Double = 0
 								Dim ProductPrice As libLockdown.ProductPrice = _ProductPrices.Find(libLockdown.ProductPriceList.FindEnum.ByProductIDAndPriceList, InventoryDetail.ProductID, PriceList.PriceListID)
 								If _Invoice.Detail.IsCollect Then
 									' Collect invoices use the web tax flags and web base price;
@@ -281,18 +281,18 @@ Public Class rptINVMasterInvoice
 										' TaxExemptAmount 100 and qty 2, 200 goes to Commissions
 										' and 800 is passed on.
 										Commissions += InventoryDetail.QtyOrdered * ProductPrice.TaxExemptAmount
-										CustomerDetails.GetBasePriceWeb(ProductPrice, (InventoryDetail.ResidentPrice - ProductPrice.TaxExemptAmount) * InventoryDetail.QtyOrdered, 0, 0, 0, 0, SubTotal, TaxTotal, Coms, Fds, CityCts)
+										CustomerDetails.GetBasePriceWeb(ProductPrice, (InventoryDetail.ResidentPrice - ProductPrice.TaxExemptAmount) * InventoryDetail.QtyOrdered, 0, 0, 0, 0, SubTotal, Tax1, Tax2, Tax3, Tax4)
 										Commissions += SubTotal
-										Fees += (TaxTotal + Coms + Fds + CityCts)
+										Fees += (Tax1 + Tax2 + Tax3 + Tax4)
 									Else
 										Commissions += InventoryDetail.ResidentPrice * InventoryDetail.QtyOrdered
 									End If
 								Else
 									If ProductPrice.IsTaxable OrElse ProductPrice.IsTaxable2 OrElse ProductPrice.IsTaxable3 OrElse ProductPrice.IsTaxable4 Then
 										Commissions += InventoryDetail.QtyOrdered * ProductPrice.TaxExemptAmount
-										CustomerDetails.GetBasePrice(ProductPrice, (InventoryDetail.ResidentPrice - ProductPrice.TaxExemptAmount) * InventoryDetail.QtyOrdered, 0, 0, 0, 0, SubTotal, TaxTotal, Coms, Fds, CityCts)
+										CustomerDetails.GetBasePrice(ProductPrice, (InventoryDetail.ResidentPrice - ProductPrice.TaxExemptAmount) * InventoryDetail.QtyOrdered, 0, 0, 0, 0, SubTotal, Tax1, Tax2, Tax3, Tax4)
 										Commissions += SubTotal
-										Fees += (TaxTotal + Coms + Fds + CityCts)
+										Fees += (Tax1 + Tax2 + Tax3 + Tax4)
 									Else
 										Commissions += InventoryDetail.ResidentPrice * InventoryDetail.QtyOrdered
 									End If
