@@ -493,13 +493,13 @@ Public Class rptINVCustomerResPullDetail
 
         _LocationDetails.ActivateFilter("", "VendorProductID ASC, ProductOrderCode ASC", DataViewRowState.CurrentRows)
 
-        Dim iCount As Boolean = False
+        Dim bHasLines As Boolean = False
         txtLocationQty.Text = ""
         txtLocationCode.Text = ""
         txtLocationDescription.Text = ""
 
         For Each invD As InventoryDetail In _LocationDetails
-            If iCount = True Then
+            If bHasLines = True Then
                 txtLocationQty.Text &= vbCrLf
                 txtLocationCode.Text &= vbCrLf
                 txtLocationDescription.Text &= vbCrLf
@@ -510,7 +510,7 @@ Public Class rptINVCustomerResPullDetail
             txtLocationQty.Text &= invD.QtyOrdered
             txtLocationCode.Text &= invD.ProductOrderCode
             txtLocationDescription.Text &= invD.PurchaseName
-            iCount = True
+            bHasLines = True
 
         Next
         _LocationDetails.Clear()
