@@ -202,11 +202,11 @@ Public Class rptINVMasterInvoice
 		Dim TotalWriteAmount As Int64
 		Dim TotalWriteCount As Int64
 		Dim TotalWriteTaxAmount As Int64
-		Dim TotalWriteTaxCount As Int64
+		Dim TotalOrderAmount As Int64
 		Dim TotalWrite2County As Int64
 		Dim TotalReverseAmount As Int64
 		Dim TotalReverseCount As Int64
-		Dim TotalReverse2County As Int64
+		Dim TotalCreditAmount As Int64
 		Dim Amount As Int64
 		Dim TaxAmount As Int64
 		Dim TotalAmount As Int64
@@ -222,11 +222,11 @@ Public Class rptINVMasterInvoice
 			TotalWriteAmount = 0
 			TotalWriteCount = 0
 			TotalWriteTaxAmount = 0
-			TotalWriteTaxCount = 0
+			TotalOrderAmount = 0
 			TotalWrite2County = 0
 			TotalReverseAmount = 0
 			TotalReverseCount = 0
-			TotalReverse2County = 0
+			TotalCreditAmount = 0
 			TotalCount = 0
 
 			CustomerDetails = _CustomerDetails.Find(CInt(_Customer.EntityID))
@@ -312,11 +312,11 @@ Public Class rptINVMasterInvoice
 				TotalCount += ItemCount
 
 				If _Invoice.WriteAmount > 0 Then
-					TotalWriteTaxCount += TotalAmount
+					TotalOrderAmount += TotalAmount
 					TotalWriteCount += TaxAmount
 					TotalWriteAmount += Amount
 				Else
-					TotalReverse2County -= TotalAmount
+					TotalCreditAmount -= TotalAmount
 					TotalReverseAmount -= TaxAmount
 					TotalWrite2County -= Amount
 				End If
@@ -327,9 +327,9 @@ Public Class rptINVMasterInvoice
 
 			Next
 
-			lblOrders.Text = modGeneral.MoneyFormat(TotalWriteTaxCount)
-			lblCredits.Text = modGeneral.MoneyFormat(TotalReverse2County)
-			lblTotal.Text = modGeneral.MoneyFormat(TotalWriteTaxCount - TotalReverse2County)
+			lblOrders.Text = modGeneral.MoneyFormat(TotalOrderAmount)
+			lblCredits.Text = modGeneral.MoneyFormat(TotalCreditAmount)
+			lblTotal.Text = modGeneral.MoneyFormat(TotalOrderAmount - TotalCreditAmount)
 			lblCustomer.Text = _Customer.Name
 
 			' A customer with no quantity ordered in the period prints no row.
