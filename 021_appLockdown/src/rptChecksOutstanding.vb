@@ -252,7 +252,7 @@ Public Class rptChecksOutstanding
         ' the report footer print.
         If _TransactionEnumerator.MoveNext() Then
             eArgs.EOF = False
-            _Transaction = CType(_TransactionEnumerator.Current, libLockdown.Transaction)
+            _Transaction = _TransactionEnumerator.Current
         Else
             eArgs.EOF = True
             ' Clearing the current row makes any further Detail_Format call leave the labels and
