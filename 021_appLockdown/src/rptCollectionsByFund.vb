@@ -1120,7 +1120,7 @@ Public Class rptCollectionsByFund
             If _TransactionEnumerator.MoveNext() Then
                 _Transaction = _TransactionEnumerator.Current
             ElseIf _FundEnumerator.MoveNext() Then
-                _Fund = CType(_FundEnumerator.Current, FinancialEntity)
+                _Fund = _FundEnumerator.Current
                 _TransactionEnumerator = _Transactions.GetEnumerator()
             Else
                 _Fund = Nothing
