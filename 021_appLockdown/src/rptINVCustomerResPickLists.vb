@@ -280,13 +280,13 @@ Public Class rptINVCustomerResPickLists
             ' next pick list starts and the resident list is read again from the top.
             If _ResidentEnumerator.MoveNext Then
                 eArgs.EOF = False
-                _Resident = CType(_ResidentEnumerator.Current, CustomerEntity)
+                _Resident = _ResidentEnumerator.Current
             Else
                 If _PickListEnumerator.MoveNext Then
                     _PickList = CType(CType(_PickListEnumerator.Current, DataRow)("PickList"), Integer)
                     _ResidentEnumerator.Reset()
                     If _ResidentEnumerator.MoveNext Then
-                        _Resident = CType(_ResidentEnumerator.Current, CustomerEntity)
+                        _Resident = _ResidentEnumerator.Current
                     End If
                     ' Count is above zero here, so the reset enumerator always yields a first
                     ' resident.
