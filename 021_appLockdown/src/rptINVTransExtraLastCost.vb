@@ -173,8 +173,7 @@ Public Class rptINVTransExtraLastCost
             Select Case Me._AccountType
                 Case AccountList.AccountType.ASSET_INVENTORY
                     dBalanceBefore = CInt(BalanceAfter(_Transaction.InventoryID, _Transaction, AccountList.AccountType.INVENTORY_QTY_ONHAND))
-                    Dim x As Integer = CInt(BalanceAfter(_Transaction.InventoryID, _Transaction, AccountList.AccountType.INVENTORY_QTY_BACKORDER))
-                    dBalanceBefore -= x
+                    dBalanceBefore -= CInt(BalanceAfter(_Transaction.InventoryID, _Transaction, AccountList.AccountType.INVENTORY_QTY_BACKORDER))
             End Select
 
 
