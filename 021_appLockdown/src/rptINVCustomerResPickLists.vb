@@ -213,7 +213,7 @@ Public Class rptINVCustomerResPickLists
     End Sub
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format
         Dim mdSubTotal As Long
-        Dim mdLateFee As Long
+        Dim mdTaxes As Long
         Dim mdTotal As Long
         Dim mlNumItems As Long
         Dim cestr As String
@@ -244,7 +244,7 @@ Public Class rptINVCustomerResPickLists
             Dim details As New InventoryDetailList
             _InvoiceDetails.ActivateFilter(cestr, "LineMessage ASC", DataViewRowState.CurrentRows)
             _InvoiceDetails.CopyInto(details.BaseDataset, cestr, DataViewRowState.CurrentRows)
-            details.GetResidentTotals("", mdSubTotal, mdLateFee, mdTotal, mlNumItems, True)
+            details.GetResidentTotals("", mdSubTotal, mdTaxes, mdTotal, mlNumItems, True)
             ests = ""
             Dim sPrevMessageLine As String = ""
             Dim invDetail As InventoryDetail
