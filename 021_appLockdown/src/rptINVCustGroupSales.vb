@@ -163,7 +163,7 @@ Public Class rptINVCustGroupSales
         If _ProductGroup Is Nothing Then
         Else
 
-            Dim lSubtotal As Long, lWholesaleResSubtotal As Long, lWholesaleTotal As Long, lQty As Long
+            Dim lSubtotal As Long, lWholesaleTax As Long, lWholesaleTotal As Long, lQty As Long
             Dim lResSubtotal As Integer, lTax As Integer, lTotal As Integer, lResQty As Integer
             lblName.Text = _ProductGroup.Name
 
@@ -171,7 +171,7 @@ Public Class rptINVCustGroupSales
             ' below use the same product ID list for this group only.
             Products.ActivateFilter("GroupID = " & _ProductGroup.GroupID, "", DataViewRowState.CurrentRows)
 
-            _InvoiceDetails.GetWholesaleTotals("ProductID IN " & Products.MakeListString, lSubtotal, lWholesaleResSubtotal, lWholesaleTotal, lQty, True)
+            _InvoiceDetails.GetWholesaleTotals("ProductID IN " & Products.MakeListString, lSubtotal, lWholesaleTax, lWholesaleTotal, lQty, True)
             _InvoiceDetails.GetResidentTotals("ProductID IN " & Products.MakeListString, lResSubtotal, lTax, lTotal, lResQty, True)
 
 
