@@ -275,7 +275,7 @@ Public Class rptINVCustomerResHousing
         _Shade = Not _Shade
 
         Dim lRetail As Long
-        Dim lFees As Long
+        Dim lTaxes As Long
         Dim lCount As Long
         Dim lAmount As Long
 
@@ -298,7 +298,7 @@ Public Class rptINVCustomerResHousing
                 End If
             Next
             ' lAmount is what this row prints and what it adds to the report total.
-            _InvoiceDetails.GetResidentTotals(WhereClause, lRetail, lFees, lAmount, lCount, True)
+            _InvoiceDetails.GetResidentTotals(WhereClause, lRetail, lTaxes, lAmount, lCount, True)
 
             _InvoiceDetails.ActivateFilter(WhereClause, "LineMessage ASC")
 
