@@ -245,49 +245,49 @@ Public Class rptResTransextraSimple
             lblAmount.Text = _Transaction.DisplayAdjustAmount(_Resident)
 
             Select Case _Transaction.Type
-                Case 4000
+                Case Transaction.TransactionType.Bill
                     ' For type 4000, bill types 1 and 2 are hidden only when another entity is the
                     ' primary one. Bill types 21, 22, 23 and 30 are always hidden for 4000, 4001,
                     ' 4500 and 4501.
-                    If (_Transaction.PrimaryEntityID <> _Resident.EntityID And (_Transaction.Type = 4000 And (_Transaction.BillType = 1 Or _Transaction.BillType = 2))) Or
-                        (_Transaction.Type = 4000 And (_Transaction.BillType = 22 Or _Transaction.BillType = 23 Or _Transaction.BillType = 30 Or _Transaction.BillType = 21)) Then
+                    If (_Transaction.PrimaryEntityID <> _Resident.EntityID And (_Transaction.Type = Transaction.TransactionType.Bill And (_Transaction.BillType = Transaction.BillTypeEnum.InvoiceXFER Or _Transaction.BillType = Transaction.BillTypeEnum.SalesTaxXFER))) Or
+                        (_Transaction.Type = Transaction.TransactionType.Bill And (_Transaction.BillType = Transaction.BillTypeEnum.SavingsMainSettlement Or _Transaction.BillType = Transaction.BillTypeEnum.SavingsSecondSettlement Or _Transaction.BillType = Transaction.BillTypeEnum.SavingsMedicalSettlement Or _Transaction.BillType = Transaction.BillTypeEnum.PrimaryBalanceSettlement)) Then
                         Detail.Visible = False
                     Else
                         Detail.Visible = True
                     End If
 
-                Case 17000
+                Case Transaction.TransactionType.AccountingAdjustment
                     Detail.Visible = False
-                Case 1000
+                Case Transaction.TransactionType.Add
                     ' Types 1000 and 1001 are hidden only when AddType is Payment.
                     If _Transaction.AddType = Transaction.AddTypeEnum.Payment Then
                         Detail.Visible = False
                     Else
                         Detail.Visible = True
                     End If
-                Case 1001
+                Case Transaction.TransactionType.AddVoid
                     If _Transaction.AddType = Transaction.AddTypeEnum.Payment Then
                         Detail.Visible = False
                     Else
                         Detail.Visible = True
                     End If
-                Case 4501
-                    If _Transaction.BillType = 22 Or _Transaction.BillType = 23 Or _Transaction.BillType = 30 Or _Transaction.BillType = 21 Then
+                Case Transaction.TransactionType.BillPaymentVoid
+                    If _Transaction.BillType = Transaction.BillTypeEnum.SavingsMainSettlement Or _Transaction.BillType = Transaction.BillTypeEnum.SavingsSecondSettlement Or _Transaction.BillType = Transaction.BillTypeEnum.SavingsMedicalSettlement Or _Transaction.BillType = Transaction.BillTypeEnum.PrimaryBalanceSettlement Then
                         Detail.Visible = False
                     Else
                         Detail.Visible = True
                     End If
-                Case 4001
-                    If _Transaction.BillType = 22 Or _Transaction.BillType = 23 Or _Transaction.BillType = 30 Or _Transaction.BillType = 21 Then
+                Case Transaction.TransactionType.BillVoid
+                    If _Transaction.BillType = Transaction.BillTypeEnum.SavingsMainSettlement Or _Transaction.BillType = Transaction.BillTypeEnum.SavingsSecondSettlement Or _Transaction.BillType = Transaction.BillTypeEnum.SavingsMedicalSettlement Or _Transaction.BillType = Transaction.BillTypeEnum.PrimaryBalanceSettlement Then
                         Detail.Visible = False
                     Else
                         Detail.Visible = True
                     End If
                 ' These types never print a row.
-                Case 24000, 24001, 24100, 24101
+                Case Transaction.TransactionType.SavingsXFER, Transaction.TransactionType.SavingsXFERVoid, Transaction.TransactionType.SavingsReleaseXFER, Transaction.TransactionType.SavingsReleaseXFERVoid
                     Detail.Visible = False
                 Case Else
-                    If _Transaction.Type = 4500 And (_Transaction.BillType = 22 Or _Transaction.BillType = 23 Or _Transaction.BillType = 30 Or _Transaction.BillType = 21) Then
+                    If _Transaction.Type = Transaction.TransactionType.BillPayment And (_Transaction.BillType = Transaction.BillTypeEnum.SavingsMainSettlement Or _Transaction.BillType = Transaction.BillTypeEnum.SavingsSecondSettlement Or _Transaction.BillType = Transaction.BillTypeEnum.SavingsMedicalSettlement Or _Transaction.BillType = Transaction.BillTypeEnum.PrimaryBalanceSettlement) Then
                         Detail.Visible = False
                     Else
                         Detail.Visible = True
@@ -295,19 +295,19 @@ Public Class rptResTransextraSimple
             End Select
 
             Select Case _Transaction.Type
-                Case 16000
+                Case Transaction.TransactionType.BalanceForward
                     lblAmount.ForeColor = Color.Red
                 ' These types show bill and collected amounts in place of the adjust amount.
-                Case 4000, 4001, 28000, 28001
+                Case Transaction.TransactionType.Bill, Transaction.TransactionType.BillVoid, Transaction.TransactionType.ResidentDebtWriteoff, Transaction.TransactionType.ResidentDebtWriteoffVoid
                     lblAmount.Text = ""
                     lblBillAmount.Text = MoneyFormat(_Transaction.WriteAmount)
                     lblBillClrAmount.Text = MoneyFormat(_Transaction.ClrAmount)
                 ' These types print with an empty adjust column.
-                Case 14000, 19101, 20000, 20001, 23000, 23001
+                Case Transaction.TransactionType.CloseEntity, Transaction.TransactionType.ComboTransactionVoid, Transaction.TransactionType.FundSweep, Transaction.TransactionType.FundSweepVoid, Transaction.TransactionType.PeriodClose, Transaction.TransactionType.PeriodCloseVoid
                     lblAmount.Text = ""
-                Case 18000
+                Case Transaction.TransactionType.ResidentRelease
                     lblAmount.Text = ""
-                Case 4600
+                Case Transaction.TransactionType.BillGroup
                     lblAmount.Text = ""
             End Select
 
@@ -316,13 +316,13 @@ Public Class rptResTransextraSimple
             lblDate.Text = _Transaction.DatePosted.ToShortDateString()
 
             Select Case _Transaction.Type
-                Case 21000
+                Case Transaction.TransactionType.Invoice
                     ' Type 21000 prints no running balance.
                     lblBalance.Text = ""
-                Case 29100, 19100
+                Case Transaction.TransactionType.SettlementReceipt, Transaction.TransactionType.ComboTransaction
                     ' AndAlso binds tighter than OrElse, so 29100 always adds its own adjustment
                     ' back. 19100 adds it back only when ComboType is Original.
-                    If _Transaction.Type = 29100 OrElse _Transaction.Type = 19100 AndAlso _Transaction.ComboType = Transaction.ComboTypeEnum.Original Then
+                    If _Transaction.Type = Transaction.TransactionType.SettlementReceipt OrElse _Transaction.Type = Transaction.TransactionType.ComboTransaction AndAlso _Transaction.ComboType = Transaction.ComboTypeEnum.Original Then
                         lblBalance.Text = MoneyFormat(BalanceAfter(_Transaction) + _Transaction.AdjustAmount(_Resident))
                     Else
                         lblBalance.Text = MoneyFormat(BalanceAfter(_Transaction))
