@@ -665,9 +665,9 @@ Public Class rptTransReceipt
             ' These types print no plain amount; only combo type 12 shows one, as the amount
             ' column on a window receipt or as an "ADBL" bill amount otherwise.
             Select Case _Transaction.Type
-                Case 11000, 12000, 14000, 18000, 19100, 19101
+                Case Transaction.TransactionType.MoneyCountError, Transaction.TransactionType.OpenEntity, Transaction.TransactionType.CloseEntity, Transaction.TransactionType.ResidentRelease, Transaction.TransactionType.ComboTransaction, Transaction.TransactionType.ComboTransactionVoid
                     lblAmount.Visible = False
-                    If _Transaction.ComboType = 12 Then
+                    If _Transaction.ComboType = Transaction.ComboTypeEnum.ReceiveAndBill Then
                         If _WindowReceipt Then
                             lblAmount.Visible = True
                         Else
@@ -677,7 +677,7 @@ Public Class rptTransReceipt
                     End If
                 ' The comment box is narrowed to end where the bill amount starts: 3.6875 - 0.75 =
                 ' 2.9375 inches.
-                Case 4000, 4001, 28000, 28001
+                Case Transaction.TransactionType.Bill, Transaction.TransactionType.BillVoid, Transaction.TransactionType.ResidentDebtWriteoff, Transaction.TransactionType.ResidentDebtWriteoffVoid
                     lblAmount.Visible = False
                     lblBillAmount.Visible = True
                     txtComment.Width = lblBillAmount.Left - txtComment.Left
@@ -686,7 +686,7 @@ Public Class rptTransReceipt
                         ' Shows "CHRG" when the resident is the primary entity of a 4000 or 28001,
                         ' or is not the primary entity of a 4001 or 28000; every other case shows
                         ' "CRED".
-                        If (_Resident.EntityID = _Transaction.PrimaryEntityID And (_Transaction.Type = 4000 Or _Transaction.Type = 28001)) Or ((_Transaction.Type = 4001 Or _Transaction.Type = 28000) And _Resident.EntityID <> _Transaction.PrimaryEntityID) Then
+                        If (_Resident.EntityID = _Transaction.PrimaryEntityID And (_Transaction.Type = Transaction.TransactionType.Bill Or _Transaction.Type = Transaction.TransactionType.ResidentDebtWriteoffVoid)) Or ((_Transaction.Type = Transaction.TransactionType.BillVoid Or _Transaction.Type = Transaction.TransactionType.ResidentDebtWriteoff) And _Resident.EntityID <> _Transaction.PrimaryEntityID) Then
                             lblBillAmount.Text = _Transaction.DisplayWriteAmount & " CHRG"
                         Else
                             lblBillAmount.Text = _Transaction.DisplayWriteAmount & " CRED"
@@ -700,7 +700,7 @@ Public Class rptTransReceipt
             If _Resident Is Nothing Then
                 ' For type 10000 with no resident, the cleared amount is shown instead of the
                 ' written amount.
-                If _Transaction.Type = 10000 Then
+                If _Transaction.Type = Transaction.TransactionType.MoneyCount Then
                     lblAmount.Text = _Transaction.DisplayClrAmount
                 Else
                     lblAmount.Text = _Transaction.DisplayWriteAmount
@@ -717,8 +717,8 @@ Public Class rptTransReceipt
                         txtComment.Text = primaryent(0).DisplayName & vbCrLf & _Transaction.DisplayComment(primaryent(0).EntityID)
                         lblAmount.Text = _Transaction.DisplayAdjustAmount(primaryent(0))
                         lblType.Text = _Transaction.DisplayType(primaryent(0))
-                        If _Transaction.Type = 4000 Or _Transaction.Type = 4001 Then
-                            If (primaryent(0).EntityID = _Transaction.PrimaryEntityID And _Transaction.Type = 4000) Or (_Transaction.Type = 4001 And primaryent(0).EntityID <> _Transaction.PrimaryEntityID) Then
+                        If _Transaction.Type = Transaction.TransactionType.Bill Or _Transaction.Type = Transaction.TransactionType.BillVoid Then
+                            If (primaryent(0).EntityID = _Transaction.PrimaryEntityID And _Transaction.Type = Transaction.TransactionType.Bill) Or (_Transaction.Type = Transaction.TransactionType.BillVoid And primaryent(0).EntityID <> _Transaction.PrimaryEntityID) Then
                                 lblBillAmount.Text = _Transaction.DisplayWriteAmount & " CHRG"
                             Else
                                 lblBillAmount.Text = _Transaction.DisplayWriteAmount & " CRED"
