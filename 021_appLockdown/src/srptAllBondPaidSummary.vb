@@ -266,10 +266,10 @@ Public Class srptAllBondPaidSummary
                             BondIDs(t.OrigTransactionID).CashDetail += t.ClrAmount
                         Else
                             Dim bond As Transaction = BondTransaction.Find(t.ParentTransactionID)
-                            If bond.Type = 1000 Then
+                            If bond.Type = Transaction.TransactionType.Add Then
                                 _CashDetail += t.ClrAmount
                                 CType(BondIDs(t.OrigTransactionID), BondTotals).CashDetail += t.ClrAmount
-                            ElseIf bond.Type = 4000 And bond.BillType = 7 Then
+                            ElseIf bond.Type = Transaction.TransactionType.Bill And bond.BillType = Transaction.BillTypeEnum.GiftCardDeposit Then
                                 _CreditDetail += t.ClrAmount
                                 CType(BondIDs(t.OrigTransactionID), BondTotals).CreditDetail += t.ClrAmount
                             End If
@@ -292,10 +292,10 @@ Public Class srptAllBondPaidSummary
                                 trans.DBFind(True, TransactionList.DBFindEnum.TransactionByID, t.ParentTransactionID)
                                 bond = trans(0)
                             End If
-                            If bond.Type = 1000 Then
+                            If bond.Type = Transaction.TransactionType.Add Then
                                 _CashFeeDetail += t.ClrAmount
                                 BondIDs(t.OrigTransactionID).CashFeeDetail += t.ClrAmount
-                            ElseIf bond.Type = 4000 And bond.BillType = 7 Then
+                            ElseIf bond.Type = Transaction.TransactionType.Bill And bond.BillType = Transaction.BillTypeEnum.GiftCardDeposit Then
                                 _CreditFeeDetail += t.ClrAmount
                                 BondIDs(t.OrigTransactionID).CreditFeeDetail += t.ClrAmount
                             End If
