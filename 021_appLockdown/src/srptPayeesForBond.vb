@@ -411,7 +411,7 @@ Public Class srptPayeesForBond
             For Each ChildTrans As Transaction In _AddChildren
                 ' Only type 4000 child transactions posted to this cash drawer's banking fee fund
                 ' count as fees. The drawer comes from the list loaded in ReportStart.
-                If ChildTrans.Type = 4000 AndAlso ChildTrans.SecEntityID = _CashDrawers.Find(CashDrawerList.FindEnum.ByID, _AddTrans.CashDrawerID).BankingFeeFundID Then
+                If ChildTrans.Type = Transaction.TransactionType.Bill AndAlso ChildTrans.SecEntityID = _CashDrawers.Find(CashDrawerList.FindEnum.ByID, _AddTrans.CashDrawerID).BankingFeeFundID Then
                     _AddBankingFeeAmount += ChildTrans.WriteAmount
                 End If
             Next
