@@ -668,7 +668,7 @@ Public Class rptPaymentTransactions
             ' These three types print negated and raise the remaining balance, while every other
             ' type lowers it. Example: a bill of 500, then a type-4501 row of 50, shows -50 with
             ' 550 remaining; a later row of 100 shows 100 with 450 remaining.
-            If Me._Transaction.Type = 4501 OrElse Me._Transaction.Type = 28001 OrElse Me._Transaction.Type = 28101 Then
+            If Me._Transaction.Type = Transaction.TransactionType.BillPaymentVoid OrElse Me._Transaction.Type = Transaction.TransactionType.ResidentDebtWriteoffVoid OrElse Me._Transaction.Type = Transaction.TransactionType.ResidentDebtTransferVoid Then
                 lblAmount.Text = MoneyFormat(-Me._Transaction.WriteAmount)
                 ' The balance carries over from row to row, so each row must be formatted once, in
                 ' fetch order.
