@@ -847,7 +847,7 @@ Public Class rptResTransactions
                 lblAmount.ForeColor = Color.Red
             Case Transaction.TransactionType.DebitCardOrdered, Transaction.TransactionType.CreditECheck, Transaction.TransactionType.BillAdded, Transaction.TransactionType.BillPaid, Transaction.TransactionType.CreditCardOrdered, Transaction.TransactionType.CreditCardCancelled, Transaction.TransactionType.DebitCardLoaded, Transaction.TransactionType.DebitCardUnloaded, Transaction.TransactionType.GenericDebitCardOrdered, Transaction.TransactionType.GenericDebitCardCancelled, Transaction.TransactionType.PrimaryCardSwapped, Transaction.TransactionType.AdditionalCardSwapped
                 ' BillAdded and BillPaid keep their amount only for ComboType 6 or 7.
-                If (_Transaction.Type = Transaction.TransactionType.BillAdded Or _Transaction.Type = Transaction.TransactionType.BillPaid) AndAlso (_Transaction.ComboType = 6 Or _Transaction.ComboType = 7) Then
+                If (_Transaction.Type = Transaction.TransactionType.BillAdded Or _Transaction.Type = Transaction.TransactionType.BillPaid) AndAlso (_Transaction.ComboType = Transaction.ComboTypeEnum.ResidentSettlementSweep Or _Transaction.ComboType = Transaction.ComboTypeEnum.ResidentSettlementReceipt) Then
                     lblAmount.Text = _Transaction.DisplayAdjustAmount(_Resident)
                 Else
                     lblAmount.Text = ""
