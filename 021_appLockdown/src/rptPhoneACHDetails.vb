@@ -131,7 +131,7 @@ Public Class rptPhoneACHDetails
             Else
                 If _Transaction.Detail.SubType = libLockdown.TransactionDetail.SubTypeEnum.PhoneACHFeesOnly Then
                     ' A fee row with bill type 28 is hidden and adds nothing to the grand total.
-                    If Not _Transaction.BillType = 28 Then
+                    If Not _Transaction.BillType = libLockdown.Transaction.BillTypeEnum.PhoneTimeRefund Then
                         _Transaction.LoadDetail()
                         lblAmount.Text = MoneyFormat(_Transaction.Detail.BankingFee)
                         _GrandTotal += _Transaction.Detail.BankingFee
@@ -141,7 +141,7 @@ Public Class rptPhoneACHDetails
                 Else
                     ' For bill type 28 the cleared amount is negated. Otherwise a voided entry
                     ' shows its WriteAmount instead of ClrAmount.
-                    If Not _Transaction.BillType = 28 Then
+                    If Not _Transaction.BillType = libLockdown.Transaction.BillTypeEnum.PhoneTimeRefund Then
                         If _Transaction.IsVoided Then
                             lblAmount.Text = MoneyFormat(_Transaction.WriteAmount)
                             _GrandTotal += _Transaction.WriteAmount
