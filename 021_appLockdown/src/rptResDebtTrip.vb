@@ -158,7 +158,7 @@ Public Class rptResDebtTrip
 		InitializeComponent()
 
 		' Add any initialization after the InitializeComponent() call.
-		If GlobalSettings.UserOptions.DebtExportFormat = 4 Then
+		If GlobalSettings.UserOptions.DebtExportFormat = DebtExportFormat.SDC Then
 			Me.Label17.Text = "Pre-SDC Collection"
 			Me.Label14.Text = "SDC Amount"
 			Me.Label20.Text = "SDC Collected"
