@@ -1061,7 +1061,7 @@ Public Class rptResTransextraSavings
                     lblAmount.ForeColor = Color.Red
                 ' These types show their amounts in the bill and collected columns instead of the
                 ' adjust column.
-                Case Transaction.TransactionType.Bill, Transaction.TransactionType.UnWriteBill, 28000, 28001
+                Case Transaction.TransactionType.Bill, Transaction.TransactionType.UnWriteBill, Transaction.TransactionType.ResidentDebtWriteoff, Transaction.TransactionType.ResidentDebtWriteoffVoid
                     lblAmount.Text = ""
                     lblBillAmount.Text = MoneyFormat(_Transaction.WriteAmount)
                     lblBillClrAmount.Text = MoneyFormat(_Transaction.ClrAmount)
