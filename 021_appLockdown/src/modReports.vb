@@ -207,8 +207,7 @@ Partial Module modReports
                                 transactionsByCategory.ToInmate = TransactionsByCategoryType.ToInmate
                             End If
                         End If
-                        Dim t2 As Transaction = t
-                        transactionsByCategory.TransactionComment = t2.CommentOrig
+                        transactionsByCategory.TransactionComment = t.CommentOrig
                         transactionsByCategory.ResidentName = residentTransaction.Name
                         transactionsByCategory.ResidentLocation = residentTransaction.DisplayLocation
                         transactionsByCategory.ResidentID = If(BookingIdSelected, residentTransaction.BookingID, residentTransaction.ResidentIDString)
