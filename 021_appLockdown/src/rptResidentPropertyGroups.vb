@@ -587,8 +587,8 @@ Public Class rptResidentPropertyGroups
         ' Without a fetched group, the row labels keep their design text.
         If _PropertyGroup Is Nothing Then Return
 
-        Dim CountTemp As Object
-        Dim Count As Integer
+        Dim ValueTemp As Object
+        Dim iValue As Integer
         Dim Temp As Object
         Dim iRecordTotal As Integer
 
@@ -596,16 +596,16 @@ Public Class rptResidentPropertyGroups
 
 
         ' SUM returns DBNull when no item belongs to the group, and the row then shows zero.
-        CountTemp = _ResidentPropertyList.Compute("SUM(Amount)", "PropertyGroupID = " & _PropertyGroup.PropertyGroupID)
-        If IsDBNull(CountTemp) Then
-            Count = 0
+        ValueTemp = _ResidentPropertyList.Compute("SUM(Amount)", "PropertyGroupID = " & _PropertyGroup.PropertyGroupID)
+        If IsDBNull(ValueTemp) Then
+            iValue = 0
         Else
-            Count = CountTemp
+            iValue = ValueTemp
         End If
         ' These running totals feed the report footer. ReportStart resets them so a rerun does not
         ' double them.
-        _ValueTotal += Count
-        Me.lblValue.Text = MoneyFormat(Count)
+        _ValueTotal += iValue
+        Me.lblValue.Text = MoneyFormat(iValue)
 
         ' The quantity is the number of matching items, and it is also zero when the group has
         ' none.
