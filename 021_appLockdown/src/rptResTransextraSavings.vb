@@ -944,11 +944,11 @@ Public Class rptResTransextraSavings
         If _Resident IsNot Nothing Then
             txtResName.Text = Resident.DisplayName
             txtResLocation.Text = Resident.Location1 & " " & Resident.Location2 & " " & Resident.Location3 & " " & Resident.Location4
-            Dim s1 As New Text.StringBuilder
-            Dim s2 As New Text.StringBuilder
-            ReportFunctions.BuildAccountBalanceList(Resident, s2, s1, Nothing)
-            txtAcct.Text = s2.ToString
-            txtBalance.Text = s1.ToString
+            Dim sbBalances As New Text.StringBuilder
+            Dim sbAccounts As New Text.StringBuilder
+            ReportFunctions.BuildAccountBalanceList(Resident, sbAccounts, sbBalances, Nothing)
+            txtAcct.Text = sbAccounts.ToString
+            txtBalance.Text = sbBalances.ToString
             ' Any failure to load the photo is swallowed. The picture stays empty and the report
             ' still prints.
             Try
