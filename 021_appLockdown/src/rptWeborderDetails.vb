@@ -215,7 +215,7 @@ Public Class rptWeborderDetails
             lblNameHDR.Visible = False
         End If
 
-        If _ReportType <> 0 AndAlso Not _PageHeaderShifted Then
+        If _ReportType <> WebOrderBatchReportsEnum.WebOrderBatches AndAlso Not _PageHeaderShifted Then
             Dim oPoint As PointF = Nothing
             _PageHeaderShifted = True
 
@@ -334,7 +334,7 @@ Public Class rptWeborderDetails
         Else
             Me.ResidentGroup.Visible = False
         End If
-        If _ReportType <> 0 Then
+        If _ReportType <> WebOrderBatchReportsEnum.WebOrderBatches Then
             Dim oPoint As PointF = Nothing
 
             oPoint = lblResidentOrders.Location
@@ -398,7 +398,7 @@ Public Class rptWeborderDetails
             lblBatchCommission.Text = MoneyFormat(_BatchCommission)
 
 
-            If _ReportType <> 0 AndAlso Not _InvoiceShifted Then
+            If _ReportType <> WebOrderBatchReportsEnum.WebOrderBatches AndAlso Not _InvoiceShifted Then
                 Dim oPoint As PointF = Nothing
                 _InvoiceShifted = True
                 oPoint = lblBatchOrders.Location
@@ -458,7 +458,7 @@ Public Class rptWeborderDetails
         Else
             Me.ResidentBatchGroup.Visible = False
         End If
-        If _ReportType <> 0 AndAlso Not _ResidentBatchShifted Then
+        If _ReportType <> WebOrderBatchReportsEnum.WebOrderBatches AndAlso Not _ResidentBatchShifted Then
             Dim oPoint As PointF = Nothing
             _ResidentBatchShifted = True
 
@@ -557,7 +557,7 @@ Public Class rptWeborderDetails
             Me.ReportFooter.Visible = False
         End If
 
-        If _ReportType <> 0 Then
+        If _ReportType <> WebOrderBatchReportsEnum.WebOrderBatches Then
             Dim oPoint As PointF = Nothing
 
             oPoint = lblTotalOrders.Location
