@@ -46,7 +46,7 @@ Public Class srptDuplicateResidents
         End If
 
         ' Zero selects ResidentIDString; any other value shows BookingID.
-        If sResidentBookingID = 0 Then
+        If sResidentBookingID = FinancialEntity.ResidentIDTypes.ResidentIDString Then
             Me.txtBookingID.Text = _CurrentResident.ResidentIDString
         Else
             Me.txtBookingID.Text = _CurrentResident.BookingID
