@@ -883,7 +883,7 @@ Public Class rptTransReceipt55MM
             txtAcctNumber.Text = "Account #" & _Resident.ResidentIDString
 
             If GlobalSettings.UserOptions.DisplayBookingID() AndAlso GlobalSettings.UserOptions.RequireBookingID() Then
-                txtBookingId.Text = _Resident.BookingID.ToString
+                txtBookingId.Text = _Resident.BookingID
             End If
         Else
             txtAcct.Text = ""
