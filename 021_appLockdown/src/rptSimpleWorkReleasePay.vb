@@ -200,7 +200,7 @@ Public Class rptSimpleWorkReleasePay
             txtName.Text = _Entities.Find(_WRPayment.PrimaryEntityID).Name
             lblResID.Text = _Entities.Find(_WRPayment.PrimaryEntityID).ResidentIDString
             lblReceiptNumber.Text = _WRPayment.TransactionID.ToString
-            Dim sComment As String = _WRPayment.CommentOrig.ToString
+            Dim sComment As String = _WRPayment.CommentOrig
 
             If bVoid Then
                 txtComment.Text = "Void For Receipt: " & CStr(_WRPayment.OrigTransactionID) & vbNewLine & "Comment: " & sComment
