@@ -116,7 +116,7 @@ Module modTest
 		If Not Match Then
 			For Each _Preorder In Preorders
 				If Globals.GlobalSettings.UserOptions.ScanSortByGroup Then
-					_Preorder.CreditInvoiceID = CInt(_Preorder.Product.GroupOrderPriority)
+					_Preorder.CreditInvoiceID = _Preorder.Product.GroupOrderPriority
 				Else
 					_Preorder.CreditInvoiceID = 0
 				End If
