@@ -113,7 +113,7 @@ Partial Module modReports
         Dim transactions As TransactionList = New TransactionList
         transactions.DBFind(TransactionList.DBFindEnum.ActiveBillsByEntity, Entity.EntityID, 0L, dtStart, dtEnd)
         ' Keeps only non-voided type 4000 rows where this entity is the primary entity.
-        transactions.ActivateFilter("PrimaryEntityID = " & Entity.EntityID & " AND TransactionType = " & CLng(4000).ToString & " AND IsVoided = 0", "", DataViewRowState.CurrentRows)
+        transactions.ActivateFilter("PrimaryEntityID = " & Entity.EntityID & " AND TransactionType = " & CLng(Transaction.TransactionType.Bill).ToString & " AND IsVoided = 0", "", DataViewRowState.CurrentRows)
         Dim f As New rptResDebt
         ' The same report serves funds, and only the title changes with the entity group.
         If Entity.EntityGroup = FinancialEntity.EntityGroupEnum.Resident Then
