@@ -484,7 +484,7 @@ Partial Public Class LockdownService
             ' Windows event log.
             If Type <> EventLogType.Debug Then
 
-                Select Case CType(Type, EventLogType)
+                Select Case Type
                     Case Else
                         ' The file log gets the bare message. Only the event log path prefixes the
                         ' user name.
