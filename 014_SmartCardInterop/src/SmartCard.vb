@@ -949,8 +949,7 @@ Public Class SmartCard
                                         _CardStringSplit(SmartCardStructure.P2CBRTry) & _
                                         _CardStringSplit(SmartCardStructure.P2CBRCounter) & _
                                         _CardStringSplit(SmartCardStructure.P2PIN)
-            Dim _LastLoadIDLong As Long = CLng(_LastLoadID)
-            Return _LastLoadIDLong
+            Return CLng(_LastLoadID)
         End Get
         Set(ByVal value As Long)
             If _IsCardValid = False Then
@@ -980,8 +979,7 @@ Public Class SmartCard
                                         _CardStringSplit(SmartCardStructure.CBRTry) & _
                                         _CardStringSplit(SmartCardStructure.CBRCounter) & _
                                         _CardStringSplit(SmartCardStructure.PIN).PadLeft(4, "0")
-            Dim _ResidentID As Long = CLng(_ResidentIDString)
-            Return _ResidentID
+            Return CLng(_ResidentIDString)
         End Get
         Set(ByVal value As Long)
             If _IsCardValid = False Then
