@@ -164,9 +164,7 @@ Public Class Database
    Public Function DBCountPendingCashLoadsByGUID(ByVal ItemGuid As String) As Integer
 
       Dim SQLStatement As String = "Select COUNT(*) from PendingCashLoads where [ItemGuid] = @ItemGuid"
-        Dim result As Integer = CInt(SQLScalar(SQLStatement, New SqlParameter("@ItemGuid", If(ItemGuid, String.Empty))))
-      
-      Return result
+      Return CInt(SQLScalar(SQLStatement, New SqlParameter("@ItemGuid", If(ItemGuid, String.Empty))))
 
    End Function
 
