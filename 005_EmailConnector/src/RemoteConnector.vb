@@ -379,7 +379,7 @@ Public Class RemoteConnector
                 Try
                     _ProcessingUpdate = True
 
-                    Dim type As Update.ProcessTypes = 0
+                    Dim type As Update.ProcessTypes = Update.ProcessTypes.Unspecified
 
                     If _ServiceType = ServiceTypes.EmailConnector Then
                         type = Update.ProcessTypes.EmailConnector
