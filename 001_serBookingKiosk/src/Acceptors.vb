@@ -60,7 +60,7 @@ Public Class Acceptors
     ''' </summary>
     Private Shared _LastEventCount As Integer = -1
     Private Shared _LastCoinNumber As Integer = -1
-    Private _LastDepositBill As libBookingKiosk.MEIBillAcceptor.MEI_Denominations = 0
+    Private _LastDepositBill As libBookingKiosk.MEIBillAcceptor.MEI_Denominations = libBookingKiosk.MEIBillAcceptor.MEI_Denominations.MARS_UNKNOWN_DENOM
     ''' <summary>
     ''' In cents; 0 or less means there is no cap.
     ''' </summary>
