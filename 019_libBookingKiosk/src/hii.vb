@@ -127,7 +127,7 @@ Public Class hii
 
         ' Type 0 is a coin. bNumber becomes the denomination unchanged, even when no enum member
         ' has that value.
-        If bType = 0 Then
+        If bType = HII_PAYMENT_COIN Then
             denom = bNumber
             RaiseEvent Stacked(denom)
         Else
@@ -194,11 +194,11 @@ Public Class hii
     Public Function FlightDeckStatusProc(ByVal bSrcNode As Byte, ByVal bStatus As Byte) As Boolean
         Dim strReason As String
         Select Case (bStatus)
-            Case 0
+            Case HII_FLIGHTDECK_CLOSED
                 strReason = "Closed"
-            Case 1
+            Case HII_FLIGHTDECK_OPEN
                 strReason = "Open"
-            Case 2
+            Case HII_FLIGHTDECK_COINJAM
                 strReason = "Coin Jam"
             Case Else
                 strReason = "Unknown"
