@@ -725,10 +725,10 @@ Public Class Session
         If Not t(1).IsWord("TABLE") Then
             If t(1).IsWord("VIEW") Then
                 Dim asAt As Integer = t.FindIndex(Function(x) x.IsWord("AS"))
-                Dim tr0 As New TSqlTranslator(Me)
-                Dim name As String = tr0.Emit(t.GetRange(2, asAt - 2))
+                Dim translator As New TSqlTranslator(Me)
+                Dim name As String = translator.Emit(t.GetRange(2, asAt - 2))
                 Raw("DROP VIEW IF EXISTS " & name)
-                Raw("CREATE VIEW " & name & " AS " & tr0.Translate(t.Skip(asAt + 1).ToList()))
+                Raw("CREATE VIEW " & name & " AS " & translator.Translate(t.Skip(asAt + 1).ToList()))
             End If
             If t(1).IsWord("INDEX") AndAlso t.Last().IsWord("REBUILD") Then Raw("REINDEX " & New TSqlTranslator(Me).Emit(t.GetRange(4, t.Count - 5)))
             Return ' ALTER DATABASE: nothing to do on SQLite
