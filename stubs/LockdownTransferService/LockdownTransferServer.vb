@@ -135,13 +135,13 @@ Public Class LockdownTransferServer
     ''' </summary>
     Private Shared Function Envelope(ByVal Headers As String, ByVal Body As Byte()) As XElement
         Dim Latin1 As Text.Encoding = Text.Encoding.GetEncoding(28591)
-        Dim Text1 As String = Latin1.GetString(Body)
+        Dim BodyText As String = Latin1.GetString(Body)
         ' Mono's client names the boundary in MIME headers at the body's start, not in the HTTP header.
-        Dim Boundary As String = Regex.Match(Headers & Text1.Substring(0, Math.Min(Text1.Length, 1000)), "boundary=""?([^"";\r\n]+)", RegexOptions.IgnoreCase).Groups(1).Value
+        Dim Boundary As String = Regex.Match(Headers & BodyText.Substring(0, Math.Min(BodyText.Length, 1000)), "boundary=""?([^"";\r\n]+)", RegexOptions.IgnoreCase).Groups(1).Value
         If Boundary = "" Then Return XElement.Parse(Text.Encoding.UTF8.GetString(Body))
         Dim Parts As New Dictionary(Of String, Byte())
         Dim Root As Byte() = Nothing
-        For Each Part As String In Text1.Split({"--" & Boundary}, StringSplitOptions.None).Skip(1)
+        For Each Part As String In BodyText.Split({"--" & Boundary}, StringSplitOptions.None).Skip(1)
             Dim HeadEnd As Integer = Part.IndexOf(vbCrLf & vbCrLf)
             If HeadEnd < 0 Then Continue For
             Dim Content As String = Part.Substring(HeadEnd + 4)
