@@ -179,14 +179,14 @@ Public Class VisitationLogServer
     End Function
 
     ''' <summary>One inmate visit of the visit for each inmate of the call, active, in the visit record's namespace.</summary>
-    Private Sub AddInmates(ByVal Visit As XElement, ByVal Call1 As XElement, ByVal When1 As String, ByVal UserID As String)
+    Private Sub AddInmates(ByVal Visit As XElement, ByVal Call1 As XElement, ByVal RecordDate As String, ByVal UserID As String)
         Dim Ns As XNamespace = Visit.Elements.First.Name.Namespace
         For Each g As String In GuidsOf(Call1)
             _InmateVisits.Add(New XElement(Ns + "RemoteEntityVisit",
                 New XElement(Ns + "EntityVisitID", _NextInmateVisitID), New XElement(Ns + "VisitID", Field(Visit, "VisitID")),
                 New XElement(Ns + "EntityGUID", g), New XElement(Ns + "IsActive", True),
-                New XElement(Ns + "DateCreated", When1), New XElement(Ns + "UserCreated", UserID),
-                New XElement(Ns + "DateUpdated", When1), New XElement(Ns + "UserUpdated", UserID), New XElement(Ns + "DeleteReason", "")))
+                New XElement(Ns + "DateCreated", RecordDate), New XElement(Ns + "UserCreated", UserID),
+                New XElement(Ns + "DateUpdated", RecordDate), New XElement(Ns + "UserUpdated", UserID), New XElement(Ns + "DeleteReason", "")))
             _NextInmateVisitID += 1
         Next
     End Sub
