@@ -34,19 +34,19 @@ Public Class hii
             Exit Sub
         End If
 
-        retval = HII_Open(nPort, bSrcNode, 4)
+        retval = HII_Open(nPort, bSrcNode, HII_OPEN_MULTITHREAD)
 
-        If retval = 0 Then
+        If retval = HIIERR_NONE Then
             retval = HII_InstallPaymentAcceptedProc(PaymentPointer)
-            If retval = 0 Then
-                retval = HII_OperatingMode(bDestNode, &H8E)
+            If retval = HIIERR_NONE Then
+                retval = HII_OperatingMode(bDestNode, HII_OPMODE_HIIENABLE_ON)
             End If
             ' Runs the disable sequence on the device, so a fresh open always leaves coin intake
             ' off.
             Try
                 Enabled = False
             Catch
-                HII_OperatingMode(bDestNode, &HE)
+                HII_OperatingMode(bDestNode, HII_OPMODE_HIIENABLE_OFF)
                 HII_Close()
                 Throw
             End Try
@@ -62,7 +62,7 @@ Public Class hii
     End Sub
 
     Public Sub close()
-        HII_OperatingMode(bDestNode, &HE)
+        HII_OperatingMode(bDestNode, HII_OPMODE_HIIENABLE_OFF)
         Dim retval As UInt32 = HII_Close()
         ' DisplayHiiError throws, so on failure _HII_open stays True.
         If retval Then
@@ -223,7 +223,7 @@ Public Class hii
             If Value Then
                 ' This blocks the calling thread for 500 ms on every enable.
                 Thread.Sleep(500)
-                nRetVal = HII_OperatingMode(bDestNode, &HF)
+                nRetVal = HII_OperatingMode(bDestNode, HII_OPMODE_INHIBITALL_OFF)
                 If nRetVal Then
                     Mask = &H3
 
@@ -235,7 +235,7 @@ Public Class hii
                 End If
             Else
 
-                nRetVal = HII_OperatingMode(bDestNode, &H8F)
+                nRetVal = HII_OperatingMode(bDestNode, HII_OPMODE_INHIBITALL_ON)
                 If nRetVal Then
                     nRetVal = HII_ReInitialise(bDestNode, 0)
                 End If
