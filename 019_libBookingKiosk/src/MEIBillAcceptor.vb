@@ -227,7 +227,7 @@ Public Class MEIBillAcceptor
                 _IncomingMessage(10) = TempBuffer(9)
 
                 _Log.AddEntry(BookingLog.LogSource.BillAcceptor, "Acceptor: " & AcceptorMessage)
-            ElseIf EnqTemp(0) = 11 Then
+            ElseIf EnqTemp(0) = MSG_ACCEPTOR_LENGTH Then
                 'Got a message without the proper header. Shouldn't happen...
                 Dim StartTime As Integer = Environment.TickCount
                 ' A first byte of 11, the acceptor frame length, is taken as a frame whose STX was
