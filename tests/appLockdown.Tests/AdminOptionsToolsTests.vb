@@ -166,9 +166,7 @@ Public Class AdminOptionsToolsTests
     ''' <summary>
     ''' SQL Browser, behind its warning and access code, runs each query typed and shows its rows
     ''' in its own columns: a query with no rows shows an empty table, and the next query only its
-    ''' own columns, in its SELECT order (the grid stand-in showed a data set's tables, not the rows
-    ''' of its table; then it kept an earlier query's columns, whose empty cells failed the
-    ''' browser's row handler; then a column of the earlier query kept its earlier place).
+    ''' own columns, in its SELECT order.
     ''' </summary>
     <Fact>
     Public Sub SqlBrowserShowsTheRowsOfTheQuery()

@@ -2,8 +2,8 @@ Imports System.Reflection
 Imports System.Text.RegularExpressions
 
 ''' <summary>
-''' Report screens' View buttons whose reports stopped before: the resident debt billing, account
-''' invoices, credits and debit time reports of a fund (whose finds TransactionList lacked), the
+''' Report screens' View buttons: the resident debt billing, account
+''' invoices, credits and debit time reports of a fund, the
 ''' resident debt reports, the check listing, receipt by type, pay stub, unpaid pay stub (of a job
 ''' made inactive) and sales tax reports, and the user reports' searches by user, each showing a row
 ''' made here where it has one.

@@ -3,7 +3,7 @@ Imports System.Reflection
 ''' <summary>
 ''' More report screens' View buttons, each opening the report of one choice in the viewer, with a
 ''' row made here where the report lists one: the debt payments, cash drawer, money receipt,
-''' deposit, check, write-off, invoice and TRIP reports (whose finds TransactionList lacked), the
+''' deposit, check, write-off, invoice and TRIP reports, the
 ''' all-transactions report behind its "are you sure" prompt, and the property reports of a site
 ''' with an inventory location; and the PRITANIX cash disbursements report on a day-first machine.
 ''' </summary>

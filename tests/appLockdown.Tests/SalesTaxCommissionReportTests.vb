@@ -87,8 +87,7 @@ Public Class SalesTaxCommissionReportTests
 
     ''' <summary>
     ''' Funds › Reports › Product Sales Tax on the fund that sold: each product it sold with the
-    ''' sales and the tax collected, and the commission due (before, the fund was taken for a
-    ''' customer and the report stopped).
+    ''' sales and the tax collected, and the commission due.
     ''' </summary>
     <Fact>
     Public Sub ProductSalesTaxOfAFundListsWhatItSoldWithTheTax()
@@ -121,7 +120,7 @@ Public Class SalesTaxCommissionReportTests
     ''' <summary>
     ''' Orders › Reports › Commission Details (shown once Options name a commission fund): for the
     ''' invoice chosen, its lines and commission; with no invoice to choose, only the request to
-    ''' choose one (before, the screen went on and failed).
+    ''' choose one.
     ''' </summary>
     <Fact>
     Public Sub CommissionDetailsReportsTheInvoiceChosenAndAsksForOneWhenThereIsNone()
