@@ -1,7 +1,7 @@
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
-''' Jobs that stopped at finds without a query: the debt collection transfer, the sweep
+''' Jobs that run through finds: the debt collection transfer, the sweep
 ''' history, a bond's payments, the PRITANIX reports.
 ''' </summary>
 <Collection("Program")>

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' The Period Invoices screen's resident receipts, shown with or without the credits, and its
-''' period invoice with credits only, for one customer: their finds of the customer's invoices
-''' and credit lines had no query.
+''' period invoice with credits only, for one customer, through their finds of the customer's
+''' invoices and credit lines.
 ''' </summary>
 <Collection("Program")>
 Public Class PeriodInvoiceCreditTests
