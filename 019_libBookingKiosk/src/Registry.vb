@@ -204,7 +204,7 @@ Public Class Registry
 
         Dim ExistingPriority As Priority = GetSettingPriorityDB(sName, Database)
 
-        If ExistingPriority <> 0 Then
+        If ExistingPriority <> Registry.Priority.NoneAssigned Then
             Priority = ExistingPriority
         Else
             SaveSettingPriorityDB(sName, Priority, Database)
