@@ -22,7 +22,7 @@ Partial Public Class RequestFiller
             Dim service As LockdownTransactionsWeb.LockdownWeb = Globals.GlobalSettings.GetLockdownTransactionWebService()
             Dim vpaResponse = service.VerifyPinAccess(Globals.GlobalSettings.UserOptions.AlvoZaKioskServiceToken, Globals.GlobalSettings.UserOptions.CreditCardSiteCode,
                                                        strResidentPassword, WSTokenManager.GetServiceAnswerComponents(Of LockdownTransactionsWeb.AnswerComponents)(modMisc.GetCreds()))
-            If vpaResponse.ResponseCode = 0 Then 'Success
+            If vpaResponse.ResponseCode = LockdownTransactionsWeb.ResponseCodeEnum.Success Then 'Success
 
                 'Find resident by pre-pin number
                 Dim feResidents As New FinancialEntityList
@@ -102,7 +102,7 @@ Partial Public Class RequestFiller
             Dim service As LockdownTransactionsWeb.LockdownWeb = Globals.GlobalSettings.GetLockdownTransactionWebService()
             Dim vpaResponse = service.VerifyPinAccess(Globals.GlobalSettings.UserOptions.AlvoZaKioskServiceToken, Globals.GlobalSettings.UserOptions.CreditCardSiteCode,
                                                        strResidentPassword, WSTokenManager.GetServiceAnswerComponents(Of LockdownTransactionsWeb.AnswerComponents)(modMisc.GetCreds()))
-            If vpaResponse.ResponseCode = 0 Then 'Success
+            If vpaResponse.ResponseCode = LockdownTransactionsWeb.ResponseCodeEnum.Success Then 'Success
 
                 'Find resident by pre-pin number
                 Dim feResidents As New FinancialEntityList
