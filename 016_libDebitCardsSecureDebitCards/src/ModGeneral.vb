@@ -47,8 +47,8 @@ Namespace Global.libDebitCards
         Public DebitCardURL As String = ""
 
         ''' <summary>
-        ''' The older per-call security token the service operations still carry. The first commit
-        ''' holds none; the token credentials passed with each call authenticate it.
+        ''' The older per-call security token the service operations still carry. It is left
+        ''' empty; the token credentials passed with each call authenticate it.
         ''' </summary>
         Private Const SecurityToken As String = ""
 

@@ -111,7 +111,7 @@ Public Class LockdownServiceTests
     End Sub
 
     ''' <summary>
-    ''' Phone time billed to the phone time fund with the CTI phone interface and the first commit's
+    ''' Phone time billed to the phone time fund with the CTI phone interface and the program's
     ''' local vendor mocks on: the service's minute work sends the queued purchase to the CTI mock,
     ''' which keeps the balance in its file (C:\Lockdown\DebitTime\CTI, under Mono a folder C: of
     ''' the working directory), marks it done, and the mock's inquiry answers the amount bought; the

@@ -101,7 +101,7 @@ Public Class AdminOptionsToolsTests
 
     ''' <summary>
     ''' The folder buttons, clicked on their tab with its interface chosen, put the folder chosen
-    ''' in the dialog into their own box; the backup folder's button (hidden, as the first commit
+    ''' in the dialog into their own box; the backup folder's button (hidden, as the program
     ''' has it) into the backup folder box, not the shared folder's.
     ''' </summary>
     <Fact>

@@ -226,7 +226,7 @@ Public Class JobResultTests
         OpenSite.OpenEntity("PIN" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 0)
         Dim Folder As String = Path.Combine(Path.GetTempPath(), "h46log-" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(Folder)
-        ' The CTI phone interface with the first commit's vendor mocks; the event log kept in files.
+        ' The CTI phone interface with the program's vendor mocks; the event log kept in files.
         With Globals.GlobalSettings.UserOptions
             .CTIDebitInterfaceEnabled = True
             .EnableLocalDebitTimeMockups = True

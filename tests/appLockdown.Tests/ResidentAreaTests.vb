@@ -388,7 +388,7 @@ Public Class ResidentAreaTests
                                                                                               End Sub, Seen)
             Window.Watch(Sub() MainWindowTests.Find(Of Button)(Screen, "cmdNewJobAssignment").PerformClick())
             Assert.Empty(Seen)
-            ' The screen opens on the facility's active assignments (the first commit's
+            ' The screen opens on the facility's active assignments (its
             ' ActiveMyFacility find), other tests' among them: the worker's is his new one.
             Dim Row As UltraGridRow = Assert.Single(MainWindowTests.Find(Of UltraGrid)(Screen, "gridJobs").Rows.Cast(Of UltraGridRow).Where(Function(r) CLng(r.Cells("EntityID").Value) = Worker.EntityID))
             Assert.Equal(Job.Name, CStr(Row.Cells("JobName").Value))
