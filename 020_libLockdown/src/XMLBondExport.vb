@@ -106,16 +106,16 @@ Public Class XMLBondExport
                                 .WriteStartElement("Bond")
                                 .WriteElementString("GUID", Bond.GUIDReference)
                                 ' "N" writes 32 hex digits with no hyphens or braces.
-                                .WriteElementString("ResGUID", CType(BondResident, FinancialEntity).GUIDRef.ToString("N"))
+                                .WriteElementString("ResGUID", BondResident.GUIDRef.ToString("N"))
                                 .WriteElementString("Amount", CStr(tmpAgencyAmt))
-                                .WriteElementString("CaseNumber", CType(BondDetail, TransactionDetail).CaseNumber)
-                                .WriteElementString("CourtDate", CType(BondDetail, TransactionDetail).CourtDateTime.ToString("MM/dd/yyyy hh:mm tt"))
-                                .WriteElementString("BondAgency", CType(BondAgency, FinancialEntity).Name)
-                                .WriteElementString("OffenseDate", CStr(CType(BondDetail, TransactionDetail).BondOffenseDate))
-                                .WriteElementString("WarrantNumber", CType(BondDetail, TransactionDetail).WarrantNumber)
-                                .WriteElementString("CitationNumber", CType(BondDetail, TransactionDetail).CitationNumber)
-                                .WriteElementString("ArrestNumber", CType(BondDetail, TransactionDetail).ArrestNumber)
-                                .WriteElementString("CauseNumber", CType(BondDetail, TransactionDetail).CauseNumber)
+                                .WriteElementString("CaseNumber", BondDetail.CaseNumber)
+                                .WriteElementString("CourtDate", BondDetail.CourtDateTime.ToString("MM/dd/yyyy hh:mm tt"))
+                                .WriteElementString("BondAgency", BondAgency.Name)
+                                .WriteElementString("OffenseDate", CStr(BondDetail.BondOffenseDate))
+                                .WriteElementString("WarrantNumber", BondDetail.WarrantNumber)
+                                .WriteElementString("CitationNumber", BondDetail.CitationNumber)
+                                .WriteElementString("ArrestNumber", BondDetail.ArrestNumber)
+                                .WriteElementString("CauseNumber", BondDetail.CauseNumber)
                             End With
                         End If
 
