@@ -172,7 +172,7 @@ Public Class clDraberiaQBDebtConversion
                         Dim liOverPayments As New Hashtable     'TOTALS new bills in addition to normal bills due
                         Dim liUnderPayments As New Hashtable    'item to bill amounts
 
-                        For Each ParsedInfo In CType(afl, ArrayList)
+                        For Each ParsedInfo In afl
 
                             ' Account movement and cash-out lines do not count toward the fee
                             ' limit. "ACCT  MOVED" with two spaces is a separate literal.
