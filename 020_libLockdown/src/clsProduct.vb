@@ -647,7 +647,7 @@ Public Class ProductUPCList
     Public Overrides Sub Add(ByVal value As ProductUPC)
         Dim ua As ProductUPC
         If value.GetType Is GetType(ProductUPC) Then
-            ua = DirectCast(value, ProductUPC)
+            ua = value
             ' A row of another table is copied in; a row of this list's table is already in it.
             If ua.DataRow.RowState = DataRowState.Detached Then
                 _table.AddProductUPCsRow(ua.DataRow)
