@@ -770,7 +770,7 @@ Public MustInherit Class TemplateImporter
                             fIgnoreCase = False
                             Dim ignoreCaseNode As XmlNode = ConditionNode.Attributes("IgnoreCase")
                             If ignoreCaseNode IsNot Nothing Then fIgnoreCase = CBool(ignoreCaseNode.Value)
-                            ConditionList.Add(New StringMatchCondition(Invert, Continuation, sFieldPropertyName, FieldPropertyType, sMatchValues, fIgnoreCase, CType(intMultiValueFieldIndex, Integer)))
+                            ConditionList.Add(New StringMatchCondition(Invert, Continuation, sFieldPropertyName, FieldPropertyType, sMatchValues, fIgnoreCase, intMultiValueFieldIndex))
                         Case "IntMatchCondition"
                             ConditionList.Add(New IntMatchCondition(Invert, Continuation, sFieldPropertyName, FieldPropertyType, sMatchValues, intMultiValueFieldIndex))
                         Case "BooleanMatchCondition"
@@ -787,7 +787,7 @@ Public MustInherit Class TemplateImporter
                             Dim type As DateMatchCondition.DateMatchType = Nothing
                             Dim typeNode As XmlNode = ConditionNode.Attributes("MatchType")
                             If typeNode IsNot Nothing Then type = CType([Enum].Parse(GetType(DateMatchCondition.DateMatchType), typeNode.Value), DateMatchCondition.DateMatchType)
-                            ConditionList.Add(New DateMatchCondition(Invert, Continuation, sFieldPropertyName, FieldPropertyType, CType(type, DateMatchCondition.DateMatchType), timespan, baseDate))
+                            ConditionList.Add(New DateMatchCondition(Invert, Continuation, sFieldPropertyName, FieldPropertyType, type, timespan, baseDate))
                         Case "IntGreaterThanCondition"
                             ConditionList.Add(New IntGreaterThanCondition(Invert, Continuation, sFieldPropertyName, FieldPropertyType, sMatchValues, intMultiValueFieldIndex))
                         Case "IntLessThanCondition"
