@@ -11,7 +11,7 @@ Public Class VisionAirXML
     Protected Overrides Function ProcessImportLine(ByVal Line As String, ByVal LineNumber As Integer) As String
         ' Lines are only collected here, because the text is not a complete XML document until the
         ' last line has arrived. Parsing waits for AfterImport.
-        XMLContent += Line.ToString & vbNewLine
+        XMLContent += Line & vbNewLine
 
 
     End Function
@@ -69,7 +69,7 @@ Public Class VisionAirXML
             Try
                 For Each Node As Xml.XmlNode In InmateNode.ChildNodes
                     If Not Node.InnerText Is Nothing Then
-                        Dim LineData As String = Node.InnerText.ToString.Trim
+                        Dim LineData As String = Node.InnerText.Trim
                         Select Case Node.Name
                             Case "JCA_Number"
                                 importLine.JCA = LineData
