@@ -15,7 +15,7 @@ Partial Public Class UserOptions
       If ControlName.Length > 0 Then ControlHash.Add(ControlName, "MoneyAddATMInterface")
       ' The default is the text "False", so with no saved value the result converts to Boolean
       ' False. Any stored value must also convert to Boolean.
-      Return _Registry.GetSettingDB("MoneyAddATMInterface", CType("False", String), GlobalSettings.Database)
+      Return _Registry.GetSettingDB("MoneyAddATMInterface", "False", GlobalSettings.Database)
     End Get
     Set(ByVal Value As Boolean)
       ' A Boolean converts to "True" or "False", which is saved against the current site, station
@@ -35,7 +35,7 @@ Partial Public Class UserOptions
     Get
       If ControlName.Length > 0 Then ControlHash.Add(ControlName, "SmartInterfaceRefID")
       ' The key is "SmartInterfaceRefID", shorter than the property name.
-      Return _Registry.GetSettingDB("SmartInterfaceRefID", CType("False", String), GlobalSettings.Database)
+      Return _Registry.GetSettingDB("SmartInterfaceRefID", "False", GlobalSettings.Database)
     End Get
     Set(ByVal Value As Boolean)
       _Registry.SaveSettingDB("SmartInterfaceRefID", CType(Value, String), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database)
@@ -45,7 +45,7 @@ Partial Public Class UserOptions
   Public Property EmergitechInterfaceRefID(Optional ByVal ControlName As String = "") As Boolean
     Get
       If ControlName.Length > 0 Then ControlHash.Add(ControlName, "EmergitechInterfaceRefID")
-      Return _Registry.GetSettingDB("EmergitechInterfaceRefID", CType("False", String), GlobalSettings.Database)
+      Return _Registry.GetSettingDB("EmergitechInterfaceRefID", "False", GlobalSettings.Database)
     End Get
     Set(ByVal Value As Boolean)
       _Registry.SaveSettingDB("EmergitechInterfaceRefID", CType(Value, String), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database)
@@ -55,7 +55,7 @@ Partial Public Class UserOptions
   Public Property WTHInterfaceEnable(Optional ByVal ControlName As String = "") As Boolean
     Get
       If ControlName.Length > 0 Then ControlHash.Add(ControlName, "WTHInterfaceEnable")
-      Return _Registry.GetSettingDB("WTHInterfaceEnable", CType("False", String), GlobalSettings.Database)
+      Return _Registry.GetSettingDB("WTHInterfaceEnable", "False", GlobalSettings.Database)
     End Get
     Set(ByVal Value As Boolean)
       _Registry.SaveSettingDB("WTHInterfaceEnable", CType(Value, String), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database)
@@ -68,7 +68,7 @@ Partial Public Class UserOptions
       ' The stored key is "IgnoreDebtCash", not the property name, and that key is what
       ' ControlHash records. Saved values stay tied to this key.
       If ControlName.Length > 0 Then ControlHash.Add(ControlName, "IgnoreDebtCash")
-      Return _Registry.GetSettingDB("IgnoreDebtCash", CType("False", String), GlobalSettings.Database)
+      Return _Registry.GetSettingDB("IgnoreDebtCash", "False", GlobalSettings.Database)
     End Get
     Set(ByVal Value As Boolean)
       _Registry.SaveSettingDB("IgnoreDebtCash", CType(Value, String), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database)
@@ -79,7 +79,7 @@ Partial Public Class UserOptions
     Get
       ' The stored key is "IgnoreDebtCheck"; renaming it here would lose existing saved values.
       If ControlName.Length > 0 Then ControlHash.Add(ControlName, "IgnoreDebtCheck")
-      Return _Registry.GetSettingDB("IgnoreDebtCheck", CType("False", String), GlobalSettings.Database)
+      Return _Registry.GetSettingDB("IgnoreDebtCheck", "False", GlobalSettings.Database)
     End Get
     Set(ByVal Value As Boolean)
       _Registry.SaveSettingDB("IgnoreDebtCheck", CType(Value, String), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database)
@@ -89,7 +89,7 @@ Partial Public Class UserOptions
   Public Property IgnoreDebtRelease(Optional ByVal ControlName As String = "") As Boolean
     Get
       If ControlName.Length > 0 Then ControlHash.Add(ControlName, "IgnoreDebtRelease")
-      Return _Registry.GetSettingDB("IgnoreDebtRelease", CType("False", String), GlobalSettings.Database)
+      Return _Registry.GetSettingDB("IgnoreDebtRelease", "False", GlobalSettings.Database)
     End Get
     Set(ByVal Value As Boolean)
       _Registry.SaveSettingDB("IgnoreDebtRelease", CType(Value, String), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database)
@@ -99,7 +99,7 @@ Partial Public Class UserOptions
   Public Property IgnoreDebtMoneyReceipt(Optional ByVal ControlName As String = "") As Boolean
     Get
       If ControlName.Length > 0 Then ControlHash.Add(ControlName, "IgnoreDebtMoneyReceipt")
-      Return _Registry.GetSettingDB("IgnoreDebtMoneyReceipt", CType("False", String), GlobalSettings.Database)
+      Return _Registry.GetSettingDB("IgnoreDebtMoneyReceipt", "False", GlobalSettings.Database)
     End Get
     Set(ByVal Value As Boolean)
       _Registry.SaveSettingDB("IgnoreDebtMoneyReceipt", CType(Value, String), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database)
@@ -109,7 +109,7 @@ Partial Public Class UserOptions
   Public Property PermissionlessPrinting(Optional ByVal ControlName As String = "") As Boolean
     Get
       If ControlName.Length > 0 Then ControlHash.Add(ControlName, "PermissionlessPrinting")
-      Return _Registry.GetSettingDB("PermissionlessPrinting", CType("False", String), GlobalSettings.Database)
+      Return _Registry.GetSettingDB("PermissionlessPrinting", "False", GlobalSettings.Database)
     End Get
     Set(ByVal Value As Boolean)
       _Registry.SaveSettingDB("PermissionlessPrinting", CType(Value, String), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database)
@@ -119,7 +119,7 @@ Partial Public Class UserOptions
   Public Property EnforceMinBalOnRelease(Optional ByVal ControlName As String = "") As Boolean
     Get
       If ControlName.Length > 0 Then ControlHash.Add(ControlName, "EnforceMinBalOnRelease")
-      Return _Registry.GetSettingDB("EnforceMinBalOnRelease", CType("False", String), GlobalSettings.Database)
+      Return _Registry.GetSettingDB("EnforceMinBalOnRelease", "False", GlobalSettings.Database)
     End Get
     Set(ByVal Value As Boolean)
       _Registry.SaveSettingDB("EnforceMinBalOnRelease", CType(Value, String), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database)
@@ -132,7 +132,7 @@ Partial Public Class UserOptions
       ' Both the registered key and the setting key are whatever text _EnableDebtCollectionVoids
       ' holds at call time.
       If ControlName.Length > 0 Then ControlHash.Add(ControlName, _EnableDebtCollectionVoids)
-      Return _Registry.GetSettingDB(_EnableDebtCollectionVoids, CType("False", String), GlobalSettings.Database)
+      Return _Registry.GetSettingDB(_EnableDebtCollectionVoids, "False", GlobalSettings.Database)
     End Get
     Set(ByVal value As Boolean)
       _Registry.SaveSettingDB(_EnableDebtCollectionVoids, CType(value, String), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database)
@@ -142,7 +142,7 @@ Partial Public Class UserOptions
   Public Property DebtWriteoffEnable(Optional ByVal ControlName As String = "") As Boolean
     Get
       If ControlName.Length > 0 Then ControlHash.Add(ControlName, "DebtWriteoffEnable")
-      Return _Registry.GetSettingDB("DebtWriteoffEnable", CType("False", String), GlobalSettings.Database)
+      Return _Registry.GetSettingDB("DebtWriteoffEnable", "False", GlobalSettings.Database)
     End Get
     Set(ByVal Value As Boolean)
       _Registry.SaveSettingDB("DebtWriteoffEnable", CType(Value, String), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database)
@@ -154,7 +154,7 @@ Partial Public Class UserOptions
       If ControlName.Length > 0 Then ControlHash.Add(ControlName, "DebtWriteOffRelDays")
       ' With no saved value, the release write-off period is 60 days. A stored value must convert
       ' to Integer.
-      Return _Registry.GetSettingDB("DebtWriteOffRelDays", CType("60", String), GlobalSettings.Database)
+      Return _Registry.GetSettingDB("DebtWriteOffRelDays", "60", GlobalSettings.Database)
     End Get
     Set(ByVal Value As Integer)
       ' A negative day count returns without saving or raising an error, so the previous stored
@@ -168,7 +168,7 @@ Partial Public Class UserOptions
     Get
       If ControlName.Length > 0 Then ControlHash.Add(ControlName, "DebtWrtOffBillAgeDays")
       ' With no saved value, the bill age is 0 days.
-      Return _Registry.GetSettingDB("DebtWrtOffBillAgeDays", CType("0", String), GlobalSettings.Database)
+      Return _Registry.GetSettingDB("DebtWrtOffBillAgeDays", "0", GlobalSettings.Database)
     End Get
     Set(ByVal Value As Integer)
       ' A negative day count is dropped silently, as for the release days.
@@ -180,7 +180,7 @@ Partial Public Class UserOptions
   Public Property HandheldEnable(Optional ByVal ControlName As String = "") As Boolean
     Get
       If ControlName.Length > 0 Then ControlHash.Add(ControlName, "HandheldEnable")
-      Return _Registry.GetSettingDB("HandheldEnable", CType("False", String), GlobalSettings.Database)
+      Return _Registry.GetSettingDB("HandheldEnable", "False", GlobalSettings.Database)
     End Get
     Set(ByVal Value As Boolean)
       _Registry.SaveSettingDB("HandheldEnable", CType(Value, String), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database)
@@ -192,7 +192,7 @@ Partial Public Class UserOptions
       If ControlName.Length > 0 Then ControlHash.Add(ControlName, "HandheldUnpostedCountStatus")
       ' This read passes an extra False flag, unlike most getters here. Its saves also go through
       ' the priority overload.
-      Return _Registry.GetSettingDB("HandheldUnpostedCountStatus", CType("False", String), GlobalSettings.Database, False)
+      Return _Registry.GetSettingDB("HandheldUnpostedCountStatus", "False", GlobalSettings.Database, False)
     End Get
     Set(ByVal value As Boolean)
       ' This option is saved with a Priority level instead of the current site, station and user
@@ -204,7 +204,7 @@ Partial Public Class UserOptions
   Public Property OpenUnfinalizedInvoiceStatus(Optional ByVal ControlName As String = "") As Boolean
     Get
       If ControlName.Length > 0 Then ControlHash.Add(ControlName, "OpenUnfinalizedInvoiceStatus")
-      Return _Registry.GetSettingDB("OpenUnfinalizedInvoiceStatus", CType("False", String), GlobalSettings.Database, False)
+      Return _Registry.GetSettingDB("OpenUnfinalizedInvoiceStatus", "False", GlobalSettings.Database, False)
     End Get
     Set(ByVal value As Boolean)
       ' Saved at Medium priority rather than against the current site, station and user.
@@ -251,7 +251,7 @@ Partial Public Class UserOptions
       If ControlName.Length > 0 Then ControlHash.Add(ControlName, "OutofStockonMenu")
       ' This option and WebserviceFileTransferEnabled default to True; the other Boolean options
       ' here default to False.
-      Return _Registry.GetSettingDB("OutofStockonMenu", CType("True", String), GlobalSettings.Database)
+      Return _Registry.GetSettingDB("OutofStockonMenu", "True", GlobalSettings.Database)
     End Get
     Set(ByVal Value As Boolean)
       _Registry.SaveSettingDB("OutofStockonMenu", CType(Value, String), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database)
@@ -261,7 +261,7 @@ Partial Public Class UserOptions
   Public Property StockLocationsOnPOReport(Optional ByVal ControlName As String = "") As Boolean
     Get
       If ControlName.Length > 0 Then ControlHash.Add(ControlName, "StockLocationsOnPOReport")
-      Return _Registry.GetSettingDB("StockLocationsOnPOReport", CType("False", String), GlobalSettings.Database)
+      Return _Registry.GetSettingDB("StockLocationsOnPOReport", "False", GlobalSettings.Database)
     End Get
     Set(ByVal Value As Boolean)
       _Registry.SaveSettingDB("StockLocationsOnPOReport", CType(Value, String), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database)
@@ -283,7 +283,7 @@ Partial Public Class UserOptions
     Get
       If ControlName.Length > 0 Then ControlHash.Add(ControlName, "InvPrintAfterPost")
       ' The key is "InvPrintAfterPost"; ControlHash records this key, not the property name.
-      Return _Registry.GetSettingDB("InvPrintAfterPost", CType("False", String), GlobalSettings.Database)
+      Return _Registry.GetSettingDB("InvPrintAfterPost", "False", GlobalSettings.Database)
     End Get
     Set(ByVal Value As Boolean)
       _Registry.SaveSettingDB("InvPrintAfterPost", CType(Value, String), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database)
@@ -293,7 +293,7 @@ Partial Public Class UserOptions
   Public Property FileTransferEnabled(Optional ByVal ControlName As String = "") As Boolean
     Get
       If ControlName.Length > 0 Then ControlHash.Add(ControlName, "FileTransferEnabled")
-      Return _Registry.GetSettingDB("FileTransferEnabled", CType("False", String), GlobalSettings.Database)
+      Return _Registry.GetSettingDB("FileTransferEnabled", "False", GlobalSettings.Database)
     End Get
     Set(ByVal Value As Boolean)
       _Registry.SaveSettingDB("FileTransferEnabled", CType(Value, String), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database)
@@ -304,7 +304,7 @@ Partial Public Class UserOptions
     Get
       If ControlName.Length > 0 Then ControlHash.Add(ControlName, "WebserviceFileTransferEnabled")
       ' Defaults to True when nothing has been saved.
-      Return _Registry.GetSettingDB("WebserviceFileTransferEnabled", CType("True", String), GlobalSettings.Database)
+      Return _Registry.GetSettingDB("WebserviceFileTransferEnabled", "True", GlobalSettings.Database)
     End Get
     Set(ByVal Value As Boolean)
       _Registry.SaveSettingDB("WebserviceFileTransferEnabled", CType(Value, String), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database)
@@ -314,7 +314,7 @@ Partial Public Class UserOptions
   Public Property FileTransferDisable100Continue(Optional ByVal ControlName As String = "") As Boolean
     Get
       If ControlName.Length > 0 Then ControlHash.Add(ControlName, "FileTransferDisable100Continue")
-      Return _Registry.GetSettingDB("FileTransferDisable100Continue", CType("False", String), GlobalSettings.Database)
+      Return _Registry.GetSettingDB("FileTransferDisable100Continue", "False", GlobalSettings.Database)
     End Get
     Set(ByVal Value As Boolean)
       _Registry.SaveSettingDB("FileTransferDisable100Continue", CType(Value, String), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database)
@@ -325,13 +325,13 @@ Partial Public Class UserOptions
     Get
       If ControlName.Length > 0 Then ControlHash.Add(ControlName, "FileTransferLast")
       ' With no saved value, the text "1/1/1900" converts to 1 January 1900.
-      Return _Registry.GetSettingDB("FileTransferLast", CType("1/1/1900", String), GlobalSettings.Database, False)
+      Return _Registry.GetSettingDB("FileTransferLast", "1/1/1900", GlobalSettings.Database, False)
     End Get
     Set(ByVal Value As Date)
       ' Value.ToString writes the date in the current culture's format. Reading it back converts
       ' that text, so the saving and reading machines need matching date formats. For example,
       ' "1/2/2020" is read as 2 January under month-first and as 1 February under day-first.
-      _Registry.SaveSettingDB("FileTransferLast", CType(Value.ToString, String), clDatabase.Registry.Priority.Facility, GlobalSettings.Database, True)
+      _Registry.SaveSettingDB("FileTransferLast", Value.ToString, clDatabase.Registry.Priority.Facility, GlobalSettings.Database, True)
     End Set
   End Property
 
@@ -346,20 +346,20 @@ Partial Public Class UserOptions
     Get
       If ControlName.Length > 0 Then ControlHash.Add(ControlName, "WarehouseCode")
       ' Defaults to an empty string when no warehouse code is saved.
-      Return _Registry.GetSettingDB("WarehouseCode", CType("", String), GlobalSettings.Database)
+      Return _Registry.GetSettingDB("WarehouseCode", "", GlobalSettings.Database)
     End Get
     Set(ByVal Value As String)
-      _Registry.SaveSettingDB("WarehouseCode", CType(Value, String), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database)
+      _Registry.SaveSettingDB("WarehouseCode", Value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database)
     End Set
   End Property
 
   Public Property WarehousePassword(Optional ByVal ControlName As String = "") As String
     Get
       If ControlName.Length > 0 Then ControlHash.Add(ControlName, "WarehousePassword")
-      Return _Registry.GetSettingDB("WarehousePassword", CType("", String), GlobalSettings.Database)
+      Return _Registry.GetSettingDB("WarehousePassword", "", GlobalSettings.Database)
     End Get
     Set(ByVal Value As String)
-      _Registry.SaveSettingDB("WarehousePassword", CType(Value, String), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database)
+      _Registry.SaveSettingDB("WarehousePassword", Value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database)
     End Set
   End Property
 
@@ -369,10 +369,10 @@ Partial Public Class UserOptions
       If ControlName.Length > 0 Then ControlHash.Add(ControlName, "WebServiceEndpoint")
       ' With no saved endpoint, LoftsURL is returned. Saving any text replaces it for the current
       ' site, station and user.
-      Return _Registry.GetSettingDB("WebServiceEndpoint", CType(LoftsURL, String), GlobalSettings.Database)
+      Return _Registry.GetSettingDB("WebServiceEndpoint", LoftsURL, GlobalSettings.Database)
     End Get
     Set(ByVal Value As String)
-      _Registry.SaveSettingDB("WebServiceEndpoint", CType(Value, String), GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database)
+      _Registry.SaveSettingDB("WebServiceEndpoint", Value, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database)
     End Set
   End Property
 
@@ -380,7 +380,7 @@ Partial Public Class UserOptions
   Public Property CCServiceLegacyEndpoint(Optional ByVal ControlName As String = "") As String
     Get
       If ControlName.Length > 0 Then ControlHash.Add(ControlName, "CCServiceLegacyEndpoint")
-      Return _Registry.GetSettingDB("CCServiceLegacyEndpoint", CType("https://secure.payments.example/Legacy/authorize.aspx", String), GlobalSettings.Database)
+      Return _Registry.GetSettingDB("CCServiceLegacyEndpoint", "https://secure.payments.example/Legacy/authorize.aspx", GlobalSettings.Database)
     End Get
         Set(ByVal Value As String)
             ' Every save reads the IDs of the current site, station and user.
