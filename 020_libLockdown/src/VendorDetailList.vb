@@ -59,7 +59,7 @@ Public Class VendorDetailList
         oData.DBSelectQuery(True, _ds, oAdapter, "DetailID", Value, SearchParameter.ParamTestEnum.Equal)
 
       Case DBFindEnum.All
-        oData.DBSelectQuery(True, _ds, oAdapter, "DetailID", CType("0", String), SearchParameter.ParamTestEnum.GreaterThan)
+        oData.DBSelectQuery(True, _ds, oAdapter, "DetailID", "0", SearchParameter.ParamTestEnum.GreaterThan)
 
       Case DBFindEnum.ByEntityID
         oData.DBSelectQuery(True, _ds, oAdapter, "EntityID", Value, SearchParameter.ParamTestEnum.Equal)
