@@ -182,7 +182,7 @@ Partial Public Class UserOptions
             End If
             ' The fallback converts to a Date on return. Because day and month are both 1, it
             ' reads as January 1, 1900 under month-first and day-first cultures alike.
-            Return _Registry.GetSettingDB("ICSWebServiceLastSync", CStr("1/1/1900"), Globals.GlobalSettings.Database, False, False)
+            Return _Registry.GetSettingDB("ICSWebServiceLastSync", "1/1/1900", Globals.GlobalSettings.Database, False, False)
 
         End Get
         Set(value As DateTime)

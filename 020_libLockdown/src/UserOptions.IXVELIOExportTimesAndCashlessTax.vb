@@ -12,7 +12,7 @@ Partial Public Class UserOptions
             ' The stored text is turned back into a Date on return. With nothing stored, the
             ' "12:00 AM" default gives midnight with no meaningful date part, so only the time of
             ' day counts here.
-            Return _Registry.GetSettingDB("KSDOCJUVCreditExportTime", CStr("12:00 AM"), GlobalSettings.Database, True, False)
+            Return _Registry.GetSettingDB("KSDOCJUVCreditExportTime", "12:00 AM", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Date)
             ' Date.ToString writes the current culture's format, so the saved text converts back
@@ -70,7 +70,7 @@ Partial Public Class UserOptions
         Get
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, "IXVELIOGrossSalesExportTime")
             ' Same midnight default and culture rule as the juvenile credit export time above.
-            Return _Registry.GetSettingDB("IXVELIOGrossSalesExportTime", CStr("12:00 AM"), GlobalSettings.Database, True, False)
+            Return _Registry.GetSettingDB("IXVELIOGrossSalesExportTime", "12:00 AM", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Date)
             _Registry.SaveSettingDB("IXVELIOGrossSalesExportTime", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
@@ -80,7 +80,7 @@ Partial Public Class UserOptions
     Public Property KSDOCJUVGrossSalesExportTime(Optional ByVal ControlName As String = "") As Date
         Get
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, "KSDOCJUVGrossSalesExportTime")
-            Return _Registry.GetSettingDB("KSDOCJUVGrossSalesExportTime", CStr("12:00 AM"), GlobalSettings.Database, True, False)
+            Return _Registry.GetSettingDB("KSDOCJUVGrossSalesExportTime", "12:00 AM", GlobalSettings.Database, True, False)
         End Get
         Set(ByVal Value As Date)
             _Registry.SaveSettingDB("KSDOCJUVGrossSalesExportTime", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, True, "")
@@ -93,7 +93,7 @@ Partial Public Class UserOptions
             ' "1/1/1900" is the value seen before any export has been recorded, and any real
             ' export date compares later than it. Day 1 of month 1 reads the same whether the
             ' culture puts the month or the day first.
-            Return _Registry.GetSettingDB("IXVELIOOrderDetailsLastExport", CStr("1/1/1900"), GlobalSettings.Database, False, False)
+            Return _Registry.GetSettingDB("IXVELIOOrderDetailsLastExport", "1/1/1900", GlobalSettings.Database, False, False)
         End Get
         Set(ByVal Value As Date)
             ' The last-run stamps pass False as the flag where the schedule, enabled and folder
@@ -106,7 +106,7 @@ Partial Public Class UserOptions
     Public Property KSDOCJUVOrderDetailsLastExport(Optional ByVal ControlName As String = "") As Date
         Get
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, "KSDOCJUVOrderDetailsLastExport")
-            Return _Registry.GetSettingDB("KSDOCJUVOrderDetailsLastExport", CStr("1/1/1900"), GlobalSettings.Database, False, False)
+            Return _Registry.GetSettingDB("KSDOCJUVOrderDetailsLastExport", "1/1/1900", GlobalSettings.Database, False, False)
         End Get
         Set(ByVal Value As Date)
             _Registry.SaveSettingDB("KSDOCJUVOrderDetailsLastExport", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, False, "")
@@ -120,7 +120,7 @@ Partial Public Class UserOptions
     Public Property IXVELIOOrderDetailsLastEmail(Optional ByVal ControlName As String = "") As Date
         Get
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, "IXVELIOOrderDetailsLastEmail")
-            Return _Registry.GetSettingDB("IXVELIOOrderDetailsLastEmail", CStr("1/1/1900"), GlobalSettings.Database, False, False)
+            Return _Registry.GetSettingDB("IXVELIOOrderDetailsLastEmail", "1/1/1900", GlobalSettings.Database, False, False)
         End Get
         Set(ByVal Value As Date)
             _Registry.SaveSettingDB("IXVELIOOrderDetailsLastEmail", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, False, "")
@@ -130,7 +130,7 @@ Partial Public Class UserOptions
     Public Property KSDOCJUVOrderDetailsLastEmail(Optional ByVal ControlName As String = "") As Date
         Get
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, "KSDOCJUVOrderDetailsLastEmail")
-            Return _Registry.GetSettingDB("KSDOCJUVOrderDetailsLastEmail", CStr("1/1/1900"), GlobalSettings.Database, False, False)
+            Return _Registry.GetSettingDB("KSDOCJUVOrderDetailsLastEmail", "1/1/1900", GlobalSettings.Database, False, False)
         End Get
         Set(ByVal Value As Date)
             _Registry.SaveSettingDB("KSDOCJUVOrderDetailsLastEmail", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, False, "")
@@ -140,7 +140,7 @@ Partial Public Class UserOptions
     Public Property IXVELIOCreditDetailsLastEmail(Optional ByVal ControlName As String = "") As Date
         Get
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, "IXVELIOCreditDetailsLastEmail")
-            Return _Registry.GetSettingDB("IXVELIOCreditDetailsLastEmail", CStr("1/1/1900"), GlobalSettings.Database, False, False)
+            Return _Registry.GetSettingDB("IXVELIOCreditDetailsLastEmail", "1/1/1900", GlobalSettings.Database, False, False)
         End Get
         Set(ByVal Value As Date)
             _Registry.SaveSettingDB("IXVELIOCreditDetailsLastEmail", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, False, "")
@@ -150,7 +150,7 @@ Partial Public Class UserOptions
     Public Property KSDOCJUVCreditDetailsLastEmail(Optional ByVal ControlName As String = "") As Date
         Get
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, "KSDOCJUVCreditDetailsLastEmail")
-            Return _Registry.GetSettingDB("KSDOCJUVCreditDetailsLastEmail", CStr("1/1/1900"), GlobalSettings.Database, False, False)
+            Return _Registry.GetSettingDB("KSDOCJUVCreditDetailsLastEmail", "1/1/1900", GlobalSettings.Database, False, False)
         End Get
         Set(ByVal Value As Date)
             _Registry.SaveSettingDB("KSDOCJUVCreditDetailsLastEmail", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, False, "")
@@ -160,7 +160,7 @@ Partial Public Class UserOptions
     Public Property IXVELIOGrossSalesLastEmail(Optional ByVal ControlName As String = "") As Date
         Get
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, "IXVELIOGrossSalesLastEmail")
-            Return _Registry.GetSettingDB("IXVELIOGrossSalesLastEmail", CStr("1/1/1900"), GlobalSettings.Database, False, False)
+            Return _Registry.GetSettingDB("IXVELIOGrossSalesLastEmail", "1/1/1900", GlobalSettings.Database, False, False)
         End Get
         Set(ByVal Value As Date)
             _Registry.SaveSettingDB("IXVELIOGrossSalesLastEmail", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, False, "")
@@ -170,7 +170,7 @@ Partial Public Class UserOptions
     Public Property KSDOCJUVGrossSalesLastEmail(Optional ByVal ControlName As String = "") As Date
         Get
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, "KSDOCJUVGrossSalesLastEmail")
-            Return _Registry.GetSettingDB("KSDOCJUVGrossSalesLastEmail", CStr("1/1/1900"), GlobalSettings.Database, False, False)
+            Return _Registry.GetSettingDB("KSDOCJUVGrossSalesLastEmail", "1/1/1900", GlobalSettings.Database, False, False)
         End Get
         Set(ByVal Value As Date)
             _Registry.SaveSettingDB("KSDOCJUVGrossSalesLastEmail", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, False, "")
@@ -180,7 +180,7 @@ Partial Public Class UserOptions
     Public Property IXVELIOGrossSalesLastExport(Optional ByVal ControlName As String = "") As Date
         Get
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, "IXVELIOGrossSalesLastExport")
-            Return _Registry.GetSettingDB("IXVELIOGrossSalesLastExport", CStr("1/1/1900"), GlobalSettings.Database, False, False)
+            Return _Registry.GetSettingDB("IXVELIOGrossSalesLastExport", "1/1/1900", GlobalSettings.Database, False, False)
         End Get
         Set(ByVal Value As Date)
             _Registry.SaveSettingDB("IXVELIOGrossSalesLastExport", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, False, "")
@@ -190,7 +190,7 @@ Partial Public Class UserOptions
     Public Property KSDOCJUVGrossSalesLastExport(Optional ByVal ControlName As String = "") As Date
         Get
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, "KSDOCJUVGrossSalesLastExport")
-            Return _Registry.GetSettingDB("KSDOCJUVGrossSalesLastExport", CStr("1/1/1900"), GlobalSettings.Database, False, False)
+            Return _Registry.GetSettingDB("KSDOCJUVGrossSalesLastExport", "1/1/1900", GlobalSettings.Database, False, False)
         End Get
         Set(ByVal Value As Date)
             _Registry.SaveSettingDB("KSDOCJUVGrossSalesLastExport", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, False, "")
@@ -200,7 +200,7 @@ Partial Public Class UserOptions
     Public Property IXVELIOCreditDetailsLastExport(Optional ByVal ControlName As String = "") As Date
         Get
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, "IXVELIOCreditDetailsLastExport")
-            Return _Registry.GetSettingDB("IXVELIOCreditDetailsLastExport", CStr("1/1/1900"), GlobalSettings.Database, False, False)
+            Return _Registry.GetSettingDB("IXVELIOCreditDetailsLastExport", "1/1/1900", GlobalSettings.Database, False, False)
         End Get
         Set(ByVal Value As Date)
             _Registry.SaveSettingDB("IXVELIOCreditDetailsLastExport", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, False, "")
@@ -209,7 +209,7 @@ Partial Public Class UserOptions
     Public Property KSDOCJUVCreditDetailsLastExport(Optional ByVal ControlName As String = "") As Date
         Get
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, "KSDOCJUVCreditDetailsLastExport")
-            Return _Registry.GetSettingDB("KSDOCJUVCreditDetailsLastExport", CStr("1/1/1900"), GlobalSettings.Database, False, False)
+            Return _Registry.GetSettingDB("KSDOCJUVCreditDetailsLastExport", "1/1/1900", GlobalSettings.Database, False, False)
         End Get
         Set(ByVal Value As Date)
             _Registry.SaveSettingDB("KSDOCJUVCreditDetailsLastExport", Value.ToString, GlobalSettings.Site.SiteID, GlobalSettings.Station.StationID, GlobalSettings.CurrentUser.UserID, True, True, GlobalSettings.Database, False, "")
