@@ -241,8 +241,7 @@ Public Class clSpillmanWS46
         Query += "</PublicSafety>" & vbCrLf
         Query += "</PublicSafetyEnvelope>"
         Response = Spillman.processXMLDocument(Query)
-        Dim InmateArray As ArrayList = ParseActiveInmates(Response)
-        Return InmateArray
+        Return ParseActiveInmates(Response)
     End Function
 
     Private Function GetInmate(ByVal ResidentID As String, ByVal IsActive As Boolean) As ArrayList
@@ -263,8 +262,7 @@ Public Class clSpillmanWS46
         Query += "</PublicSafety>" & vbCrLf
         Query += "</PublicSafetyEnvelope>"
         Response = Spillman.processXMLDocument(Query)
-        Dim InmateArray As ArrayList = ParseActiveInmates(Response)
-        Return InmateArray
+        Return ParseActiveInmates(Response)
     End Function
 
     ''' <summary>
@@ -517,8 +515,7 @@ Public Class clSpillmanWS46
         Query += "</PublicSafety>" & vbCrLf
         Query += "</PublicSafetyEnvelope>"
         Dim Response As String = Spillman.processXMLDocument(Query)
-        Dim InmateArray As ArrayList = PartialParseInmates(Response)
-        Return InmateArray
+        Return PartialParseInmates(Response)
     End Function
 
     'Missing fields from a partial parse: 
@@ -666,8 +663,7 @@ Public Class clSpillmanWS46
         Query += "</PublicSafety>" & vbCrLf
         Query += "</PublicSafetyEnvelope>"
         Response = Spillman.processXMLDocument(Query)
-        Dim InmateArray As ArrayList = ParseActiveInmatesBookingTableOnly(Response)
-        Return InmateArray
+        Return ParseActiveInmatesBookingTableOnly(Response)
     End Function
 
     Private Function ParseActiveInmatesBookingTableOnly(ByVal ActiveInmateQueryResponse As String) As ArrayList
