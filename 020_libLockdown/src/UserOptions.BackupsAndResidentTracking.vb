@@ -19,8 +19,7 @@ Partial Public Class UserOptions
         Get
             ' The default string is converted to a Date when the setting is absent. This getter
             ' never registers the control name in ControlHash.
-            Dim d = _Registry.GetSettingDB("DBBackupTime", "3/12/2004", Globals.GlobalSettings.Database, False, False)
-            Return d
+            Return _Registry.GetSettingDB("DBBackupTime", "3/12/2004", Globals.GlobalSettings.Database, False, False)
         End Get
         Set(ByVal value As Date)
             ' Read the stored time before saving, so the comparison below sees the old value

@@ -155,8 +155,7 @@ Partial Public Class UserOptions
         ' Each piece must contain "=" or i(1) throws IndexOutOfRangeException. Text after a second
         ' "=" in a piece is dropped. A repeated key makes ToDictionary throw. An empty string
         ' gives an empty dictionary.
-        Dim dict = result.Select(Function(x) x.Split("="c)).ToDictionary(Function(i) i(0), Function(i) i(1))
-        Return dict
+        Return result.Select(Function(x) x.Split("="c)).ToDictionary(Function(i) i(0), Function(i) i(1))
     End Function
 
     Public Function ConvertDictionaryToString(ByVal dict As Dictionary(Of String, String)) As String
