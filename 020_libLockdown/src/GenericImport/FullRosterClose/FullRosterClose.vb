@@ -96,7 +96,7 @@ Namespace GenericImport.FullRosterClose
                 Dim RelRec As EntityRelease = oEntityReleaseList(0)
                 Dim EntityReleaseAction As New EntityReleaseAction()
                 EntityReleaseAction.EntityReleaseID = RelRec.EntityReleaseID
-                EntityReleaseAction.ProcessType = 2
+                EntityReleaseAction.ProcessType = EntityReleaseAction.ProcessTypes.OptionType
                 EntityReleaseAction.ActionType = OptionType
                 EntityReleaseAction.ActionName = OptionName
                 EntityReleaseAction.DataValue1 = _MinRecordsToClose
@@ -140,7 +140,7 @@ Namespace GenericImport.FullRosterClose
                 Dim RelRec As EntityRelease = oEntityReleaseList(0)
                 Dim entReleaseAct As New EntityReleaseAction()
                 entReleaseAct.EntityReleaseID = RelRec.EntityReleaseID
-                entReleaseAct.ProcessType = 2
+                entReleaseAct.ProcessType = EntityReleaseAction.ProcessTypes.OptionType
                 entReleaseAct.ActionType = OptionType
                 entReleaseAct.ActionName = OptionName
 
@@ -205,7 +205,7 @@ Namespace GenericImport.FullRosterClose
                 Dim RelRec As EntityRelease = oEntityReleaseList(0)
                 Dim EntityReleaseAction As New EntityReleaseAction()
                 EntityReleaseAction.EntityReleaseID = RelRec.EntityReleaseID
-                EntityReleaseAction.ProcessType = 2
+                EntityReleaseAction.ProcessType = EntityReleaseAction.ProcessTypes.OptionType
                 EntityReleaseAction.ActionType = OptionType
                 EntityReleaseAction.ActionName = OptionName
                 EntityReleaseAction.DataValue1 = _RecordSourceNameRegEx
