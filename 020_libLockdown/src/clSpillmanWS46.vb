@@ -392,13 +392,13 @@ Public Class clSpillmanWS46
                     Case "RaceCategory"
                         Select Case sub46Element.InnerText.Trim.ToUpper
                             Case "W"
-                                Inmate.Race = 6
+                                Inmate.Race = FinancialEntity.EthnicGroupEnum.White
                             Case "B"
-                                Inmate.Race = 3
+                                Inmate.Race = FinancialEntity.EthnicGroupEnum.Black
                             Case "I"
-                                Inmate.Race = 1
+                                Inmate.Race = FinancialEntity.EthnicGroupEnum.Native_American
                             Case Else
-                                Inmate.Race = 0
+                                Inmate.Race = FinancialEntity.EthnicGroupEnum.Unspecified
                         End Select
                     Case "SocSecNumber"
                         Inmate.SSN = sub46Element.InnerText.Trim
@@ -554,13 +554,13 @@ Public Class clSpillmanWS46
                     Case "RaceCategory"
                         Select Case sub46Element.InnerText.Trim.ToUpper
                             Case "W"
-                                CurrentInmate.Race = 6
+                                CurrentInmate.Race = FinancialEntity.EthnicGroupEnum.White
                             Case "B"
-                                CurrentInmate.Race = 3
+                                CurrentInmate.Race = FinancialEntity.EthnicGroupEnum.Black
                             Case "I"
-                                CurrentInmate.Race = 1
+                                CurrentInmate.Race = FinancialEntity.EthnicGroupEnum.Native_American
                             Case Else
-                                CurrentInmate.Race = 0
+                                CurrentInmate.Race = FinancialEntity.EthnicGroupEnum.Unspecified
                         End Select
                     Case "SocSecNumber"
                         CurrentInmate.SSN = sub46Element.InnerText.Trim
@@ -733,7 +733,7 @@ Public Class clSpillmanWS46
         TempResident.LocationStreet = ""
         TempResident.LocationZip = ""
         TempResident.MiddleName = ""
-        TempResident.Race = 0
+        TempResident.Race = FinancialEntity.EthnicGroupEnum.Unspecified
         TempResident.SSN = ""
         TempResident.Suffix = ""
         TempResident.BookingID = ""
