@@ -48,26 +48,26 @@ Public Class ZenbemexFRPImport
         Dim _Tag As Tag
         Dim sFirstName, sLastName, sMiddleName, sSurname As String
 
-        Dim hmm = ParseFRPImportLine(Line, LineNumber)
+        Dim ParsedLine = ParseFRPImportLine(Line, LineNumber)
 
         ' The bills are drawn against the site fund named "FRP". Without it, every line fails.
         Dim BankAccount As FinancialEntity = GlobalSettings.SiteFunds.Find(FinancialEntityList.FindEnum.ByName, "FRP")
 
         ' A line whose debt number is non-numeric or zero stops with an exception naming the line
         ' number.
-        If (IsNumeric(hmm.DebtNumber)) AndAlso CDbl(hmm.DebtNumber) > 0 Then
+        If (IsNumeric(ParsedLine.DebtNumber)) AndAlso CDbl(ParsedLine.DebtNumber) > 0 Then
             ' A debt number already seen in this run is skipped without error, so a debt repeated
             ' in the file never gets a second bill.
-            If Not _DebtHash.Contains(hmm.DebtNumber) Then
+            If Not _DebtHash.Contains(ParsedLine.DebtNumber) Then
 
                 ' Single quotes are doubled so the tag name is valid inside the filter expression.
-                _Tags.ActivateFilter("Name='" & hmm.Tag.Replace("'", "''") & "'")
+                _Tags.ActivateFilter("Name='" & ParsedLine.Tag.Replace("'", "''") & "'")
                 If _Tags.Count > 0 Then
                     _Tag = _Tags.Item(0)
                 ElseIf _Tags.Count = 0 Then
                     _Tag = _Tags.NewTag
                     _Tag.IsActive = True
-                    _Tag.Name = hmm.Tag
+                    _Tag.Name = ParsedLine.Tag
                     _Tag.DBNew()
                 End If
 
