@@ -531,9 +531,9 @@ Public Class VendingLocationDetailList
             Else
                 With Me.FilteredRows
                     Dim ThisRow As clDatabase.dsVendingLocationDetails.VendingLocationDetailsRow = .Item(index)
-                    Dim Thing As New VendingLocationDetail(ThisRow)
+                    Dim Detail As New VendingLocationDetail(ThisRow)
                     .Item(index) = ThisRow
-                    Return Thing
+                    Return Detail
                 End With
             End If
         End Get
@@ -618,16 +618,16 @@ Public Class VendingLocationDetailList
             Get
                 If _IsLocked Then
                     Dim ThisRow As clDatabase.dsVendingLocationDetails.VendingLocationDetailsRow = _Rows(Me._iCurrentRow)
-                    Dim Thing As New VendingLocationDetail(ThisRow)
+                    Dim Detail As New VendingLocationDetail(ThisRow)
                     _Rows(Me._iCurrentRow) = ThisRow
-                    Return Thing
+                    Return Detail
                 Else
                     If Me._ParentList.IsFilterActive Then
                         With Me._ParentList.FilteredRows
                             Dim ThisRow As clDatabase.dsVendingLocationDetails.VendingLocationDetailsRow = .Item(Me._iCurrentRow)
-                            Dim Thing As New VendingLocationDetail(ThisRow)
+                            Dim Detail As New VendingLocationDetail(ThisRow)
                             .Item(Me._iCurrentRow) = ThisRow
-                            Return Thing
+                            Return Detail
                         End With
                     Else
                         Dim ThisRow As clDatabase.dsVendingLocationDetails.VendingLocationDetailsRow = Me._ParentList._table(Me._iCurrentRow)
