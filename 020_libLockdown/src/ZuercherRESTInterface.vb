@@ -199,24 +199,24 @@ Public Class ZuercherRESTInterface
     ''' </summary>
     Public Function VerifyInmateData(Linedata As InmateLine) As Boolean
         Dim Retval As Boolean = True
-        Dim CurrentNomination As FinancialEntity = _AllResidents.Find(FinancialEntityList.FindEnum.ByResidentIDString, Linedata.JCA.Trim)
+        Dim CurrentResident As FinancialEntity = _AllResidents.Find(FinancialEntityList.FindEnum.ByResidentIDString, Linedata.JCA.Trim)
 
-        If CurrentNomination IsNot Nothing Then
-            If (CurrentNomination.BookingID = Linedata.BookingNumber) AndAlso
-                    (CurrentNomination.FirstName = Linedata.FirstName) AndAlso
-                    (CurrentNomination.MiddleName = Linedata.MiddleName) AndAlso
-                    (CurrentNomination.EthnicCode = RaceToEthnicCode(Linedata.Race)) AndAlso
-                    (CurrentNomination.LastName = Linedata.LastName) AndAlso
-                    ((CurrentNomination.Birthday = Linedata.Birthday) OrElse (Linedata.Birthday = New DateTime(1800, 1, 1))) AndAlso
-                    (CurrentNomination.Location1 = Linedata.Annex) AndAlso
-                    (CurrentNomination.Location2 = Linedata.Block) AndAlso
-                    (CurrentNomination.Location3 = Linedata.FloorNumber) AndAlso
-                    (CurrentNomination.Location4 = Linedata.Cell) AndAlso
-                    (CurrentNomination.Gender = Linedata.Sex) AndAlso
-                    ((CurrentNomination.BookInDate = Linedata.BookingDate) OrElse (Linedata.BookingDate = New DateTime(1800, 1, 1))) Then
+        If CurrentResident IsNot Nothing Then
+            If (CurrentResident.BookingID = Linedata.BookingNumber) AndAlso
+                    (CurrentResident.FirstName = Linedata.FirstName) AndAlso
+                    (CurrentResident.MiddleName = Linedata.MiddleName) AndAlso
+                    (CurrentResident.EthnicCode = RaceToEthnicCode(Linedata.Race)) AndAlso
+                    (CurrentResident.LastName = Linedata.LastName) AndAlso
+                    ((CurrentResident.Birthday = Linedata.Birthday) OrElse (Linedata.Birthday = New DateTime(1800, 1, 1))) AndAlso
+                    (CurrentResident.Location1 = Linedata.Annex) AndAlso
+                    (CurrentResident.Location2 = Linedata.Block) AndAlso
+                    (CurrentResident.Location3 = Linedata.FloorNumber) AndAlso
+                    (CurrentResident.Location4 = Linedata.Cell) AndAlso
+                    (CurrentResident.Gender = Linedata.Sex) AndAlso
+                    ((CurrentResident.BookInDate = Linedata.BookingDate) OrElse (Linedata.BookingDate = New DateTime(1800, 1, 1))) Then
 
                 Retval = False
-                _FoundInmates.Add(CurrentNomination.ResidentIDString)
+                _FoundInmates.Add(CurrentResident.ResidentIDString)
             End If
         End If
 
