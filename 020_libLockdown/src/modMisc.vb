@@ -327,8 +327,7 @@ Public Module modMisc
     ''' LF becomes a space and CR is removed, so CRLF turns into a single space.
     ''' </summary>
     Public Function StripCarrageReturn(ByVal sInput As String) As String
-        Dim returnString As String = sInput.Replace(Chr(10), " ")
-        Return returnString.Replace(Chr(13), "")
+        Return sInput.Replace(Chr(10), " ").Replace(Chr(13), "")
     End Function
 
     Public Function StripAllButDigits(ByVal sInput As String) as String
