@@ -169,8 +169,7 @@ Partial Public Class UserOptions
         Get
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, "BondMappings")
             ' An empty stored value gives an empty dictionary rather than an error.
-            Dim mappings As String = _Registry.GetSettingDB("BondMappings", "", GlobalSettings.Database, False, False)
-            Return ConvertStringToDictionary(mappings)
+            Return ConvertStringToDictionary(_Registry.GetSettingDB("BondMappings", "", GlobalSettings.Database, False, False))
         End Get
         Set(Value As Dictionary(Of String, String))
             ' The mappings are rebuilt in key order before saving. This makes the stored text list
