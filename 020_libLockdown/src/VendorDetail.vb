@@ -136,7 +136,7 @@ Public Class VendorDetail
 
   Public Property ExpiryDate() As Date
     Get
-      Return CDate(_row.ExpiryDate)
+      Return _row.ExpiryDate
     End Get
     Set(ByVal Value As Date)
       _row.ExpiryDate = Value
