@@ -170,7 +170,7 @@ Public Class InventoryProduct
 
     Property IsOnsiteItem As Boolean
         Get
-            Return CBool(_row.IsOnsiteItem)
+            Return _row.IsOnsiteItem
         End Get
         Set(ByVal Value As Boolean)
             _row.IsOnsiteItem = Value
