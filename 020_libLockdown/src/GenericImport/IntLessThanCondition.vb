@@ -28,9 +28,7 @@ Namespace GenericImport
 
         Public ReadOnly Property MultiValueFieldIndex() As Integer Implements IReleaseActionCondition.MultiValueFieldIndex
             Get
-                Dim rtn As Integer = Nothing
-                rtn = MultiValueIndex
-                Return rtn
+                Return MultiValueIndex
             End Get
         End Property
 
