@@ -1201,15 +1201,13 @@ Public Module modMisc
     ''' <param name="DigitLength">Number of digits (Ex: 4)</param>
     ''' <returns>Integer representation of the maximum value we can store in that number of digits</returns>
     Public Function GetMaxValueForDigitLength(ByVal DigitLength As Integer) As Integer
-        Dim Rval As Integer
         ' Ten nines would exceed Integer.MaxValue (2147483647).
         If DigitLength > 9 Then
             Throw New ArgumentException("Resulting value will be too large")
         End If
         Dim base As String = "9"
         ' Example: 4 gives "9999". A DigitLength of 0 or 1 gives 9.
-        Rval = CInt(base.PadRight(DigitLength, "9"))
-        Return Rval
+        Return CInt(base.PadRight(DigitLength, "9"))
     End Function
 
     ''' <summary>
