@@ -176,7 +176,6 @@ Public Class UserAuthList
         If _bFilterActive Then
             Throw New Exception("Remove attempted with filter active")
         End If
-        Dim retval As Boolean
         Dim row As dsUserAuths.UserAuthsRow
         Dim rows As New List(Of dsUserAuths.UserAuthsRow)
 
@@ -190,8 +189,7 @@ Public Class UserAuthList
         For Each row In rows
             _table.Rows.Remove(row)
         Next
-        retval = rows.Count > 0
-        Return retval
+        Return rows.Count > 0
     End Function
 
     Public Overrides Function GetEnumerator() As System.Collections.Generic.IEnumerator(Of UserAuth)
