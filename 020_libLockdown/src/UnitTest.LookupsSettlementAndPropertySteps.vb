@@ -203,9 +203,7 @@ Partial Public Class UnitTest
             If myAutoTransactionList.Count > 1 Then
                 Throw New Exception("Multiple auto transactions found with the same comment.")
             Else
-                Dim myAutoTran As AutoTransaction
-                myAutoTran = myAutoTransactionList.Item(0)
-                Return myAutoTran
+                Return myAutoTransactionList.Item(0)
             End If
         End If
     End Function
