@@ -105,7 +105,7 @@ Partial Public Class UserOptions
             Return GetPathRegistrySetting(ControlName, "InvoiceExportFolder", IO.Path.Combine(GlobalSettings.StationConfig.SharedFolder, GlobalSettings.Site.Code))
         End Get
         Set(ByVal Value As String)
-            If InvoiceExportFolder().Trim <> IO.Path.Combine(GlobalSettings.StationConfig.SharedFolder, GlobalSettings.Site.Code).ToString.Trim OrElse Value.ToString.Trim <> IO.Path.Combine(GlobalSettings.StationConfig.SharedFolder, GlobalSettings.Site.Code).ToString.Trim Then
+            If InvoiceExportFolder().Trim <> IO.Path.Combine(GlobalSettings.StationConfig.SharedFolder, GlobalSettings.Site.Code).Trim OrElse Value.Trim <> IO.Path.Combine(GlobalSettings.StationConfig.SharedFolder, GlobalSettings.Site.Code).Trim Then
                 SavePathRegistrySetting("InvoiceExportFolder", Value, True, True)
             End If
         End Set
