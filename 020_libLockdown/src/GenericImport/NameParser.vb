@@ -24,7 +24,7 @@ Namespace GenericImport
                     Dim NameMatch As Match = Regex.Match(Data, LMFSRegEx)
                     Dim Names() As String = {String.Empty, String.Empty, String.Empty, String.Empty}
                     For i As Integer = 1 To NameMatch.Groups.Count - 1
-                        If NameMatch.Groups(i).Captures.Count > 0 Then Names(i - 1) = NameMatch.Groups(i).Captures(0).Value.ToString.Trim
+                        If NameMatch.Groups(i).Captures.Count > 0 Then Names(i - 1) = NameMatch.Groups(i).Captures(0).Value.Trim
                     Next
                     ' Output has one more slot than Names, and that fifth slot is always Nothing.
                     Dim Output(Names.Length) As String
@@ -37,7 +37,7 @@ Namespace GenericImport
                     Dim NameMatch As Match = Regex.Match(Data, LMFSRegEx)
                     Dim Names() As String = {String.Empty, String.Empty, String.Empty, String.Empty}
                     For i As Integer = 1 To NameMatch.Groups.Count - 1
-                        If NameMatch.Groups(i).Captures.Count > 0 Then Names(i - 1) = NameMatch.Groups(i).Captures(0).Value.ToString.Trim
+                        If NameMatch.Groups(i).Captures.Count > 0 Then Names(i - 1) = NameMatch.Groups(i).Captures(0).Value.Trim
                     Next
                     Dim Output(Names.Length) As String
                     Array.Copy(Names, Output, Names.Length)
