@@ -101,7 +101,7 @@ Public Class ZuercherRESTInterface
                     Try
                         For Each SubElement As XmlNode In Element.ChildNodes
                             If SubElement.InnerText IsNot Nothing Then
-                                Dim Value As String = SubElement.InnerText.ToString.Trim
+                                Dim Value As String = SubElement.InnerText.Trim
                                 Select Case SubElement.Name
                                     Case "jacket_number"
                                         CurrentLine.JCA = Value
