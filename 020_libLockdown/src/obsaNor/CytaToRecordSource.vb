@@ -79,7 +79,7 @@ Namespace Global.libLockdown
                 ' The raw response is logged with the error so the failing document can be
                 ' inspected. If the service call itself threw, this is still the initial empty
                 ' document.
-                Dim xml As Object = responseXML.InnerXml.ToString
+                Dim xml As Object = responseXML.InnerXml
                 Call modMisc.EventLogEntry(Me.GetType, "CytaTo Resident Import error: " & ex.ToString & vbNewLine & vbNewLine & "XML: " & xml, EventLogType.Error)
             End Try
             ' Errors are logged, not rethrown, so the caller gets a partial or empty list.
