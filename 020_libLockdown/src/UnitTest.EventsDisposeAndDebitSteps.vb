@@ -295,7 +295,7 @@ Partial Public Class UnitTest
             LogSuccess(True)
 
         Catch ex As Exception
-            LogSuccess(False, ex.Message.ToString)
+            LogSuccess(False, ex.Message)
         End Try
     End Sub
 

@@ -193,7 +193,7 @@ Partial Public Class UnitTest
             End If
 
         Catch ex As Exception
-            LogSuccess(False, ex.Message.ToString)
+            LogSuccess(False, ex.Message)
         End Try
 
     End Sub
@@ -215,7 +215,7 @@ Partial Public Class UnitTest
                 End If
             End If
         Catch ex As Exception
-            LogSuccess(False, ex.Message.ToString)
+            LogSuccess(False, ex.Message)
         End Try
 
     End Sub
