@@ -174,8 +174,8 @@ Public Class GenericExternalBillingIO
         ' Splits on commas that are followed by an even number of double quotes. Commas inside
         ' quoted fields are kept, so `7,"x,y",z` gives three fields. Quotes stay in the fields and
         ' are trimmed afterwards.
-        Dim IsQuoted As String = ",(?=(?:[^""]*""[^""]*"")*(?![^""]*""))"
-        Dim Delimiter As New Regex(IsQuoted)
+        Dim CsvPattern As String = ",(?=(?:[^""]*""[^""]*"")*(?![^""]*""))"
+        Dim Delimiter As New Regex(CsvPattern)
         Dim Lines() As String = Delimiter.Split(Line)
         Dim par As ImportLine
         Dim Amount As String
