@@ -36,7 +36,7 @@ Partial Public Class UserOptions
                     Dim aPriority As clDatabase.Registry.Priority = _Registry.GetSettingPriorityDB("DebtLetterAdditionalDebtFooterFile", Globals.GlobalSettings.Database)
                     ' A priority of 0 is treated as none stored and falls back to
                     ' StationCorporate.
-                    SharedDocument.Update(Value, SharedDocument.DebtLetterFileNames.DebtLetterAdditionalDebtFooter, SharedDocument.FileTypes.DebtLetter, If(aPriority = 0, clDatabase.Registry.Priority.Station, aPriority))
+                    SharedDocument.Update(Value, SharedDocument.DebtLetterFileNames.DebtLetterAdditionalDebtFooter, SharedDocument.FileTypes.DebtLetter, If(aPriority = clDatabase.Registry.Priority.NoneAssigned, clDatabase.Registry.Priority.Station, aPriority))
                 End If
             End If
             ' This runs whether or not the copy above happened, so the setting always records the
@@ -81,7 +81,7 @@ Partial Public Class UserOptions
                     Dim aPriority As clDatabase.Registry.Priority = _Registry.GetSettingPriorityDB("DebtLetterEMHeaderFile", Globals.GlobalSettings.Database)
                     ' The DebtLetterFileNames value picks which shared document this path is filed
                     ' as, so it must stay paired with this property's setting key.
-                    SharedDocument.Update(Value, SharedDocument.DebtLetterFileNames.DebtLetterEMHeader, SharedDocument.FileTypes.DebtLetter, If(aPriority = 0, clDatabase.Registry.Priority.Station, aPriority))
+                    SharedDocument.Update(Value, SharedDocument.DebtLetterFileNames.DebtLetterEMHeader, SharedDocument.FileTypes.DebtLetter, If(aPriority = clDatabase.Registry.Priority.NoneAssigned, clDatabase.Registry.Priority.Station, aPriority))
                 End If
             End If
             _Registry.SaveSettingDB("DebtLetterEMHeaderFile", Value.ToString, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, True, Globals.GlobalSettings.Database)
@@ -108,7 +108,7 @@ Partial Public Class UserOptions
             If (Not String.IsNullOrWhiteSpace(Value) AndAlso IO.File.Exists(Value)) Then
                 If Not Globals.GlobalSettings.StationConfig.AllowSharedFolders Then
                     Dim aPriority As clDatabase.Registry.Priority = _Registry.GetSettingPriorityDB("DebtLetterEMFooterFile", Globals.GlobalSettings.Database)
-                    SharedDocument.Update(Value, SharedDocument.DebtLetterFileNames.DebtLetterEMFooter, SharedDocument.FileTypes.DebtLetter, If(aPriority = 0, clDatabase.Registry.Priority.Station, aPriority))
+                    SharedDocument.Update(Value, SharedDocument.DebtLetterFileNames.DebtLetterEMFooter, SharedDocument.FileTypes.DebtLetter, If(aPriority = clDatabase.Registry.Priority.NoneAssigned, clDatabase.Registry.Priority.Station, aPriority))
                 End If
             End If
             _Registry.SaveSettingDB("DebtLetterEMFooterFile", Value.ToString, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, True, Globals.GlobalSettings.Database)
@@ -136,7 +136,7 @@ Partial Public Class UserOptions
             If (Not String.IsNullOrWhiteSpace(Value) AndAlso IO.File.Exists(Value)) Then
                 If Not Globals.GlobalSettings.StationConfig.AllowSharedFolders Then
                     Dim aPriority As clDatabase.Registry.Priority = _Registry.GetSettingPriorityDB("DebtLetterSupervisionHeaderFile", Globals.GlobalSettings.Database)
-                    SharedDocument.Update(Value, SharedDocument.DebtLetterFileNames.DebtLetterSupervisionHeader, SharedDocument.FileTypes.DebtLetter, If(aPriority = 0, clDatabase.Registry.Priority.Station, aPriority))
+                    SharedDocument.Update(Value, SharedDocument.DebtLetterFileNames.DebtLetterSupervisionHeader, SharedDocument.FileTypes.DebtLetter, If(aPriority = clDatabase.Registry.Priority.NoneAssigned, clDatabase.Registry.Priority.Station, aPriority))
                 End If
             End If
             _Registry.SaveSettingDB("DebtLetterSupervisionHeaderFile", Value.ToString, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, True, Globals.GlobalSettings.Database)
@@ -164,7 +164,7 @@ Partial Public Class UserOptions
             If (Not String.IsNullOrWhiteSpace(Value) AndAlso IO.File.Exists(Value)) Then
                 If Not Globals.GlobalSettings.StationConfig.AllowSharedFolders Then
                     Dim aPriority As clDatabase.Registry.Priority = _Registry.GetSettingPriorityDB("DebtLetterSupervisionFooterFile", Globals.GlobalSettings.Database)
-                    SharedDocument.Update(Value, SharedDocument.DebtLetterFileNames.DebtLetterSupervisionFooter, SharedDocument.FileTypes.DebtLetter, If(aPriority = 0, clDatabase.Registry.Priority.Station, aPriority))
+                    SharedDocument.Update(Value, SharedDocument.DebtLetterFileNames.DebtLetterSupervisionFooter, SharedDocument.FileTypes.DebtLetter, If(aPriority = clDatabase.Registry.Priority.NoneAssigned, clDatabase.Registry.Priority.Station, aPriority))
                 End If
             End If
             _Registry.SaveSettingDB("DebtLetterSupervisionFooterFile", Value.ToString, Globals.GlobalSettings.Site.SiteID, Globals.GlobalSettings.Station.StationID, Globals.GlobalSettings.CurrentUser.UserID, True, True, Globals.GlobalSettings.Database)
