@@ -357,7 +357,7 @@ Partial Public Class UserOptions
         Set(ByVal value As Boolean)
             ' Saved through the SaveSettingDB overload that takes 300, with no site, station or
             ' user IDs, unlike the options above. PostingRestrictionID uses 300 too.
-            _Registry.SaveSettingDB("BlockOrdering", value.ToString, 300, GlobalSettings.Database)
+            _Registry.SaveSettingDB("BlockOrdering", value.ToString, Priority.Facility, GlobalSettings.Database)
         End Set
     End Property
 
@@ -367,7 +367,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("PostingRestrictionID", 0, GlobalSettings.Database)
         End Get
         Set(ByVal value As Integer)
-            _Registry.SaveSettingDB("PostingRestrictionID", value.ToString, 300, GlobalSettings.Database)
+            _Registry.SaveSettingDB("PostingRestrictionID", value.ToString, Priority.Facility, GlobalSettings.Database)
         End Set
     End Property
 #End Region
@@ -382,7 +382,7 @@ Partial Public Class UserOptions
             ' The pen package and interface options pass 500 to the same overload, where the
             ' booking options pass 300. Copy the number from the matching group when adding an
             ' option.
-            _Registry.SaveSettingDB("PoliceCentral2NewFormat", value.ToString, 500, GlobalSettings.Database)
+            _Registry.SaveSettingDB("PoliceCentral2NewFormat", value.ToString, Priority.[Global], GlobalSettings.Database)
         End Set
     End Property
 #End Region
@@ -396,7 +396,7 @@ Partial Public Class UserOptions
             Return _Registry.GetSettingDB("SelvinixBondingInterfaceEnabled", "False", GlobalSettings.Database)
         End Get
         Set(ByVal value As Boolean)
-            _Registry.SaveSettingDB("SelvinixBondingInterfaceEnabled", value.ToString, 500, GlobalSettings.Database)
+            _Registry.SaveSettingDB("SelvinixBondingInterfaceEnabled", value.ToString, Priority.[Global], GlobalSettings.Database)
         End Set
     End Property
 #End Region
