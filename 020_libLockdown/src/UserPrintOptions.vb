@@ -379,7 +379,7 @@ Public Class UserPrintOptions
             Return GlobalSettings.Registry.GetSettingDB("MicrFont", "CCodeMICR", GlobalSettings.Database)
         End Get
         Set(ByVal Value As String)
-            GlobalSettings.Registry.SaveSettingDB("MicrFont", Value.ToString, 200, GlobalSettings.Database)
+            GlobalSettings.Registry.SaveSettingDB("MicrFont", Value.ToString, Priority.Station, GlobalSettings.Database)
         End Set
     End Property
 
@@ -389,7 +389,7 @@ Public Class UserPrintOptions
             Return CBool(GlobalSettings.Registry.GetSettingDB("PrintMicrOnChecks", "False", GlobalSettings.Database))
         End Get
         Set(ByVal Value As Boolean)
-            GlobalSettings.Registry.SaveSettingDB("PrintMicrOnChecks", Value.ToString, 200, GlobalSettings.Database)
+            GlobalSettings.Registry.SaveSettingDB("PrintMicrOnChecks", Value.ToString, Priority.Station, GlobalSettings.Database)
         End Set
     End Property
 
