@@ -250,74 +250,74 @@ Public Class TiburonLANDAVELInterface
             ' Resident.UPD file - RESIDENT.TXT Parsing '
             ''''''''''''''''''''''''''''''''''''''''''''
             Select Case LineNumber
-                Case 18
+                Case UpdateFileEnum.Agency
                     _Import.Agency = Data(1)
-                Case 14
+                Case UpdateFileEnum.Bed
                     _Import.Bed = Data(1)
-                Case 9
+                Case UpdateFileEnum.BirthDate
                     _Import.BirthDate = Data(1)
-                Case 15
+                Case UpdateFileEnum.Booking
                     _Import.Booking = Data(1)
-                Case 16
+                Case UpdateFileEnum.BookingDate
                     _Import.BookingDate = Data(1)
-                Case 1
+                Case UpdateFileEnum.DataType
                     _Import.DataType = Data(1)
-                Case 12
+                Case UpdateFileEnum.Facility
                     _Import.Facility = Data(1)
 
-                Case 6
+                Case UpdateFileEnum.FirstName
                     _Import.FirstName = Data(1)
-                Case 22
+                Case UpdateFileEnum.Height
                     _Import.Height = Data(1)
-                Case 13
+                Case UpdateFileEnum.Housing
                     _Import.Housing = Data(1)
-                Case 5
+                Case UpdateFileEnum.LastName
                     _Import.LastName = Data(1)
-                Case 7
+                Case UpdateFileEnum.MI
                     _Import.MI = Data(1)
-                Case 2
+                Case UpdateFileEnum.Operation
                     _Import.Operation = Data(1)
-                Case 8
+                Case UpdateFileEnum.PatientID
                     ' Leading zeros are stripped so that padded and unpadded IDs match, for
                     ' example "000123" and "123".
                     _Import.PatientID = Data(1).TrimStart("0")
-                Case 21
+                Case UpdateFileEnum.PhotoPath
                     _Import.PhotoPath = Data(1)
-                Case 4
+                Case UpdateFileEnum.PostDate
                     _Import.PostDate = Data(1)
-                Case 11
+                Case UpdateFileEnum.Race
                     _Import.Race = Data(1)
-                Case 17
+                Case UpdateFileEnum.ReleaseDate
                     _Import.ReleaseDate = Data(1)
-                Case 3
+                Case UpdateFileEnum.SequenceID
                     _Import.SequenceID = Data(1)
-                Case 10
+                Case UpdateFileEnum.Sex
                     _Import.Sex = Data(1)
-                Case 19
+                Case UpdateFileEnum.Status
                     _Import.Status = Data(1)
-                Case 20
+                Case UpdateFileEnum.UserID
                     _Import.UserID = Data(1)
             End Select
 
         Else
             Select Case LineNumber
-                Case 8
+                Case LOCFileEnum.Agency
                     _Import.Agency = Data(1)
-                Case 6
+                Case LOCFileEnum.Bed
                     _Import.Bed = Data(1)
-                Case 1
+                Case LOCFileEnum.DataType
                     _Import.DataType = Data(1)
-                Case 4
+                Case LOCFileEnum.Facility
                     _Import.Facility = Data(1)
-                Case 5
+                Case LOCFileEnum.Housing
                     _Import.Housing = Data(1)
-                Case 3
+                Case LOCFileEnum.PatientID
                     ' This is stripped the same way as the UPDATE layout so both file types find
                     ' the same resident.
                     _Import.PatientID = Data(1).TrimStart("0")
-                Case 2
+                Case LOCFileEnum.SequenceID
                     _Import.SequenceID = Data(1)
-                Case 9
+                Case LOCFileEnum.UserID
                     _Import.UserID = Data(1)
 
             End Select
