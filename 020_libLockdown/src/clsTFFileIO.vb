@@ -280,8 +280,7 @@ Public Class SmartJAILResidentIO
         Public IsActive As String
     End Structure
     ''' <summary>
-    ''' Positions in the comma-separated line. The parser reads these positions by literal
-    ''' index, so both must change together.
+    ''' Positions in the comma-separated line, as ParseSmartResidentLine reads them.
     ''' </summary>
     Public Enum LockdownGenericFormat
         InmateID = 0
@@ -450,13 +449,13 @@ Public Class SmartJAILResidentIO
 
 
         ' This is no longer coming to us in a js obj - this array construction will suffice.
-        oneImportLine.InmateID = "ECSO" & strArray(0).Substring(0, 2) & "MNI" & strArray(0).Substring(2).Trim
-        oneImportLine.NumericID = strArray(0)
-        oneImportLine.LastName = strArray(1)
-        oneImportLine.FirstName = strArray(2)
-        oneImportLine.MiddleName = strArray(3)
-        oneImportLine.Race = strArray(8)
-        oneImportLine.Sex = strArray(9)
+        oneImportLine.InmateID = "ECSO" & strArray(LockdownGenericFormat.InmateID).Substring(0, 2) & "MNI" & strArray(LockdownGenericFormat.InmateID).Substring(2).Trim
+        oneImportLine.NumericID = strArray(LockdownGenericFormat.InmateID)
+        oneImportLine.LastName = strArray(LockdownGenericFormat.LastName)
+        oneImportLine.FirstName = strArray(LockdownGenericFormat.FirstName)
+        oneImportLine.MiddleName = strArray(LockdownGenericFormat.MiddleName)
+        oneImportLine.Race = strArray(LockdownGenericFormat.Ethnic)
+        oneImportLine.Sex = strArray(LockdownGenericFormat.Gender)
 
 
         Try
@@ -464,14 +463,14 @@ Public Class SmartJAILResidentIO
             ' field using the current culture and is parsed back later by IsDate and CDate. A
             ' bad value is swallowed and leaves the field Nothing, which keeps the stored
             ' date.
-            oneImportLine.DateofBirth = DateTime.ParseExact(strArray(5), "yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture)
+            oneImportLine.DateofBirth = DateTime.ParseExact(strArray(LockdownGenericFormat.DateofBirth), "yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture)
         Catch ex As Exception
         End Try
         Try
-            oneImportLine.BookinDate = DateTime.ParseExact(strArray(6), "yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture)
+            oneImportLine.BookinDate = DateTime.ParseExact(strArray(LockdownGenericFormat.BookinDate), "yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture)
         Catch ex As Exception
         End Try
-        oneImportLine.Location = strArray(7)
+        oneImportLine.Location = strArray(LockdownGenericFormat.Location)
         ' String.Split always returns at least one element. A*B gives Location1 A, Location2 B
         ' and Location3 empty. Parts after the third are dropped.
         Dim locations As Object() = oneImportLine.Location.Split(CType("*", Char))
@@ -487,7 +486,7 @@ Public Class SmartJAILResidentIO
                 End If
             End If
         End If
-        oneImportLine.IsActive = strArray(10)
+        oneImportLine.IsActive = strArray(LockdownGenericFormat.Active)
 
         Return oneImportLine
 
