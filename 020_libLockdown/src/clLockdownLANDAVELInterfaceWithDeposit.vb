@@ -607,9 +607,9 @@ Public Class clMassFundCreditImport
             Exit Function
         End If
         Dim newline As ImportLine
-        newline.InmateID = lineArray(0).Trim
+        newline.InmateID = lineArray(TFAlriVoTransFormat.InmateID).Trim
         ' The dollar amount is converted to cents as a string, so "12.34" becomes "1234".
-        newline.PurchaseAmount = CStr(CDbl(lineArray(1)) * 100)
+        newline.PurchaseAmount = CStr(CDbl(lineArray(TFAlriVoTransFormat.PurchaseAmount)) * 100)
         Return newline
     End Function
 End Class
