@@ -93,9 +93,9 @@ Public Class WVInmateBalanceImport
         Dim ParsedLine As ImportLine
         Dim NameArray() As String
         split = Line.Split(New Char() {CChar(";")})
-        ParsedLine.ResidentID = split(0).Trim
-        ParsedLine.Balance = split(2).Trim
-        NameArray = split(1).Split(New Char() {CChar(" ")})
+        ParsedLine.ResidentID = split(WVImport.ResidentID).Trim
+        ParsedLine.Balance = split(WVImport.Balance).Trim
+        NameArray = split(WVImport.ResidentName).Split(New Char() {CChar(" ")})
         ' The name is split on single spaces. The first word, stripped of commas, is the last
         ' name, followed by the first and middle names. Words past the third are dropped.
         If NameArray.Length > 0 AndAlso NameArray(0).Trim.Length > 0 Then
