@@ -17,8 +17,8 @@ Public Class WesternUnionResidentImport
     End Property
 
     ''' <summary>
-    ''' These positions match the literal indexes in ParseCyrelorResidentLine and the field order
-    ''' WesternUnionResidentExport writes; change all three together.
+    ''' ParseCyrelorResidentLine reads these positions, and they match the field order
+    ''' WesternUnionResidentExport writes; change both together.
     ''' </summary>
     Enum WesternUnionResidentFormat
         RecordType
@@ -117,17 +117,17 @@ Public Class WesternUnionResidentImport
         ' keeps that quote. Fields past index 10 are ignored.
         Dim Items = Line.Split(",")
 
-        ParseCyrelorResidentLine.RecordType = Items(0).Trim(Chr(34))
-        ParseCyrelorResidentLine.ResidentID = Items(1).Trim(Chr(34))
-        ParseCyrelorResidentLine.EntityID = Items(2).Trim(Chr(34))
-        ParseCyrelorResidentLine.FacilityCode = Items(3).Trim(Chr(34))
-        ParseCyrelorResidentLine.FirstName = Items(4).Trim(Chr(34))
-        ParseCyrelorResidentLine.MiddleName = Items(5).Trim(Chr(34))
-        ParseCyrelorResidentLine.LastName = Items(6).Trim(Chr(34))
-        ParseCyrelorResidentLine.Location1 = Items(7).Trim(Chr(34))
-        ParseCyrelorResidentLine.Location2 = Items(8).Trim(Chr(34))
-        ParseCyrelorResidentLine.Location3 = Items(9).Trim(Chr(34))
-        ParseCyrelorResidentLine.Location4 = Items(10).Trim(Chr(34))
+        ParseCyrelorResidentLine.RecordType = Items(WesternUnionResidentFormat.RecordType).Trim(Chr(34))
+        ParseCyrelorResidentLine.ResidentID = Items(WesternUnionResidentFormat.ResidentID).Trim(Chr(34))
+        ParseCyrelorResidentLine.EntityID = Items(WesternUnionResidentFormat.EntityID).Trim(Chr(34))
+        ParseCyrelorResidentLine.FacilityCode = Items(WesternUnionResidentFormat.FacilityCode).Trim(Chr(34))
+        ParseCyrelorResidentLine.FirstName = Items(WesternUnionResidentFormat.FirstName).Trim(Chr(34))
+        ParseCyrelorResidentLine.MiddleName = Items(WesternUnionResidentFormat.MiddleName).Trim(Chr(34))
+        ParseCyrelorResidentLine.LastName = Items(WesternUnionResidentFormat.LastName).Trim(Chr(34))
+        ParseCyrelorResidentLine.Location1 = Items(WesternUnionResidentFormat.Location1).Trim(Chr(34))
+        ParseCyrelorResidentLine.Location2 = Items(WesternUnionResidentFormat.Location2).Trim(Chr(34))
+        ParseCyrelorResidentLine.Location3 = Items(WesternUnionResidentFormat.Location3).Trim(Chr(34))
+        ParseCyrelorResidentLine.Location4 = Items(WesternUnionResidentFormat.Location4).Trim(Chr(34))
 
 
     End Function
