@@ -15,8 +15,7 @@ Public Class FenbedexGenericResidentImport
     Private _Contacts As New ContactList
 
     ''' <summary>
-    ''' These are column positions in the file. ParseSmartResidentLine uses literal indexes
-    ''' instead, so both must be kept in step.
+    ''' These are column positions in the file, as ParseSmartResidentLine reads them.
     ''' </summary>
     Public Enum LockdownGenericFormat
         InternalBookingID = 0
@@ -279,50 +278,50 @@ Public Class FenbedexGenericResidentImport
         XferList = SplitExpression.Split(Line)
         ' The booking ID joins columns 0 and 1 with the dashes removed from column 0, so
         ' "12-34" and "5" give "12345". It is empty only when both columns are empty.
-        LineData.InternalBookingID = XferList(0).Replace("-", "").Trim(""""c) & XferList(1).Trim(""""c)
+        LineData.InternalBookingID = XferList(LockdownGenericFormat.InternalBookingID).Replace("-", "").Trim(""""c) & XferList(LockdownGenericFormat.BookingIDPart2).Trim(""""c)
         ' Dashes and leading zeros are dropped, so "00-0123" becomes "123". Resident lookup
         ' and the release check in CloseInactive both compare against this stripped form.
-        LineData.InmateID = XferList(2).Replace("-", "").Trim(""""c).TrimStart("0"c)
-        LineData.LastName = XferList(5).Trim(""""c)
-        LineData.FirstName = XferList(3).Trim(""""c)
-        LineData.MiddleName = XferList(4).Trim(""""c)
-        LineData.Suffix = XferList(6).Trim(""""c)
-        LineData.Race = XferList(7).Trim(""""c)
-        LineData.Sex = XferList(8).Trim(""""c)
+        LineData.InmateID = XferList(LockdownGenericFormat.InmateID).Replace("-", "").Trim(""""c).TrimStart("0"c)
+        LineData.LastName = XferList(LockdownGenericFormat.LastName).Trim(""""c)
+        LineData.FirstName = XferList(LockdownGenericFormat.FirstName).Trim(""""c)
+        LineData.MiddleName = XferList(LockdownGenericFormat.MiddleName).Trim(""""c)
+        LineData.Suffix = XferList(LockdownGenericFormat.Suffix).Trim(""""c)
+        LineData.Race = XferList(LockdownGenericFormat.Race).Trim(""""c)
+        LineData.Sex = XferList(LockdownGenericFormat.Sex).Trim(""""c)
         Try
             ' The date is left-padded to eight digits so that a dropped leading zero still
             ' parses: "1021990" becomes "01021990", which is 2 Jan 1990. An unparseable date
             ' becomes 1 Jan 1900, so the CDate calls in ResidentsAreEqual always get a valid
             ' date.
-            LineData.DateofBirth = DateTime.ParseExact(XferList(9).Trim(""""c).PadLeft(8, "0"c), "MMddyyyy", CultureInfo.InvariantCulture)
+            LineData.DateofBirth = DateTime.ParseExact(XferList(LockdownGenericFormat.DateofBirth).Trim(""""c).PadLeft(8, "0"c), "MMddyyyy", CultureInfo.InvariantCulture)
         Catch ex As Exception
             LineData.DateofBirth = New Date(1900, 1, 1)
         End Try
         Try
-            LineData.BookinDate = DateTime.ParseExact(XferList(10).Trim(""""c).PadLeft(8, "0"c), "MMddyyyy", CultureInfo.InvariantCulture)
+            LineData.BookinDate = DateTime.ParseExact(XferList(LockdownGenericFormat.BookinDate).Trim(""""c).PadLeft(8, "0"c), "MMddyyyy", CultureInfo.InvariantCulture)
         Catch ex As Exception
             LineData.BookinDate = New Date(1900, 1, 1)
         End Try
-        LineData.Location1 = XferList(13).Trim(""""c)
-        LineData.Location2 = XferList(14).Trim(""""c)
-        LineData.Location3 = XferList(15).Trim(""""c)
-        LineData.Location4 = XferList(16).Trim(""""c)
+        LineData.Location1 = XferList(LockdownGenericFormat.Location1).Trim(""""c)
+        LineData.Location2 = XferList(LockdownGenericFormat.Location2).Trim(""""c)
+        LineData.Location3 = XferList(LockdownGenericFormat.Location3).Trim(""""c)
+        LineData.Location4 = XferList(LockdownGenericFormat.Location4).Trim(""""c)
         ' A blank level takes the default. A numeric level is converted to Integer. Anything
         ' else throws and fails that line.
-        If XferList(18).Trim(""""c).Length = 0 Then
+        If XferList(LockdownGenericFormat.PrivilegeLevel).Trim(""""c).Length = 0 Then
             LineData.PrivilegeLevel = GlobalSettings.UserOptions.DefaultPrivilegeLevel()
-        ElseIf IsNumeric(XferList(18).Trim(""""c)) Then
-            LineData.PrivilegeLevel = XferList(18).Trim(""""c)
+        ElseIf IsNumeric(XferList(LockdownGenericFormat.PrivilegeLevel).Trim(""""c)) Then
+            LineData.PrivilegeLevel = XferList(LockdownGenericFormat.PrivilegeLevel).Trim(""""c)
         Else
             Throw New Exception("Privilege Level must be numeric")
         End If
         ' Street and alternate line are joined with a space. The outer Trim removes the
         ' trailing space when the alternate line is empty.
-        LineData.HomeStreet = (XferList(19).Trim(""""c) & " " & XferList(20).Trim(""""c)).Trim
-        LineData.HomeAltAddressLine = XferList(20).Trim(""""c)
-        LineData.HomeCity = XferList(21).Trim(""""c)
-        LineData.HomeState = XferList(22).Trim(""""c)
-        LineData.HomeZip = XferList(23).Trim(""""c)
+        LineData.HomeStreet = (XferList(LockdownGenericFormat.HomeStreet).Trim(""""c) & " " & XferList(LockdownGenericFormat.HomeAltAddressLine).Trim(""""c)).Trim
+        LineData.HomeAltAddressLine = XferList(LockdownGenericFormat.HomeAltAddressLine).Trim(""""c)
+        LineData.HomeCity = XferList(LockdownGenericFormat.HomeCity).Trim(""""c)
+        LineData.HomeState = XferList(LockdownGenericFormat.HomeState).Trim(""""c)
+        LineData.HomeZip = XferList(LockdownGenericFormat.HomeZip).Trim(""""c)
         Return LineData
     End Function
 
