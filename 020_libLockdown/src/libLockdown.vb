@@ -529,42 +529,42 @@ Public Class ICONResidentIO
 
         'Hack to allow ICON Site with tight logic...handles inmate number.
         If GlobalSettings.UserOptions.ICONUseInmateNumber() Then
-            LineData.InmateNumber = XferList(13).Trim(""""c)
-            LineData.BookingNumber = XferList(0).Trim(""""c).Replace("-", "")
+            LineData.InmateNumber = XferList(CyrelorResidentFormat.InmateNumber).Trim(""""c)
+            LineData.BookingNumber = XferList(CyrelorResidentFormat.BookingNumber).Trim(""""c).Replace("-", "")
         ElseIf GlobalSettings.UserOptions.ICONUseLocalID() Then
-            LineData.InmateNumber = XferList(21).Trim(""""c)
-            LineData.BookingNumber = XferList(13).Trim(""""c)
+            LineData.InmateNumber = XferList(CyrelorResidentFormat.LocalID).Trim(""""c)
+            LineData.BookingNumber = XferList(CyrelorResidentFormat.InmateNumber).Trim(""""c)
         Else
-            LineData.InmateNumber = XferList(0).Trim(""""c).Replace("-", "")
-            LineData.BookingNumber = XferList(13).Trim(""""c)
+            LineData.InmateNumber = XferList(CyrelorResidentFormat.BookingNumber).Trim(""""c).Replace("-", "")
+            LineData.BookingNumber = XferList(CyrelorResidentFormat.InmateNumber).Trim(""""c)
         End If
 
-        LineData.LastName = XferList(1).Trim(""""c)
-        LineData.FirstName = XferList(2).Trim(""""c)
-        LineData.MiddleName = XferList(3).Trim(""""c)
+        LineData.LastName = XferList(CyrelorResidentFormat.LastName).Trim(""""c)
+        LineData.FirstName = XferList(CyrelorResidentFormat.FirstName).Trim(""""c)
+        LineData.MiddleName = XferList(CyrelorResidentFormat.MiddleName).Trim(""""c)
 
-        LineData.Facility = XferList(4).Trim(""""c)
-        LineData.Pod = XferList(5).Trim(""""c)
-        LineData.Cell = XferList(6).Trim(""""c)
-        LineData.Bed = XferList(7).Trim(""""c)
+        LineData.Facility = XferList(CyrelorResidentFormat.Facility).Trim(""""c)
+        LineData.Pod = XferList(CyrelorResidentFormat.Pod).Trim(""""c)
+        LineData.Cell = XferList(CyrelorResidentFormat.Cell).Trim(""""c)
+        LineData.Bed = XferList(CyrelorResidentFormat.Bed).Trim(""""c)
 
         ' A blank or malformed DOB makes ParseExact throw, so that line fails. There is no
         ' fallback date here.
-        LineData.DOB = DateTime.ParseExact(XferList(8).Trim(""""c), "yyyyMMdd", DateTimeFormatInfo.InvariantInfo)
-        LineData.Gender = XferList(9).Trim(""""c)
-        LineData.EthnicGroup = XferList(10).Trim(""""c)
-        LineData.EyeColor = XferList(11).Trim(""""c)
-        LineData.HairColor = XferList(12).Trim(""""c)
-        LineData.SSN = XferList(19).Trim(""""c)
+        LineData.DOB = DateTime.ParseExact(XferList(CyrelorResidentFormat.DOB).Trim(""""c), "yyyyMMdd", DateTimeFormatInfo.InvariantInfo)
+        LineData.Gender = XferList(CyrelorResidentFormat.Gender).Trim(""""c)
+        LineData.EthnicGroup = XferList(CyrelorResidentFormat.EthnicGroup).Trim(""""c)
+        LineData.EyeColor = XferList(CyrelorResidentFormat.EyeColor).Trim(""""c)
+        LineData.HairColor = XferList(CyrelorResidentFormat.HairColor).Trim(""""c)
+        LineData.SSN = XferList(CyrelorResidentFormat.SSN).Trim(""""c)
 
-        LineData.Address = XferList(14).Trim(""""c)
-        LineData.City = XferList(15).Trim(""""c)
-        LineData.State = XferList(16).Trim(""""c)
-        LineData.ZIP = XferList(17).Trim(""""c)
-        LineData.Phone = XferList(18).Trim(""""c)
+        LineData.Address = XferList(CyrelorResidentFormat.Address).Trim(""""c)
+        LineData.City = XferList(CyrelorResidentFormat.City).Trim(""""c)
+        LineData.State = XferList(CyrelorResidentFormat.State).Trim(""""c)
+        LineData.ZIP = XferList(CyrelorResidentFormat.ZIP).Trim(""""c)
+        LineData.Phone = XferList(CyrelorResidentFormat.Phone).Trim(""""c)
 
-        LineData.LocalID = XferList(21).Trim(""""c)
-        LineData.ReleaseFlag = XferList(22).Trim(""""c).ToUpper
+        LineData.LocalID = XferList(CyrelorResidentFormat.LocalID).Trim(""""c)
+        LineData.ReleaseFlag = XferList(CyrelorResidentFormat.ReleaseFlag).Trim(""""c).ToUpper
 
         Return LineData
 
