@@ -335,16 +335,16 @@ Public Class clTFProductIOCC
     Private Function ParseCCProductLine(Line As String, LineNumber As Integer) As ImportLine
         'input 7cherry pie|30.00|30.00|6.9
         Dim tsa() As String = Line.Split("|")
-        ParseCCProductLine.OrderCode = tsa(0)
-        ParseCCProductLine.ShortDescription = tsa(1)
-        If IsNumeric(tsa(2).Trim(New Char() {"$"})) Then
-            ParseCCProductLine.SalePrice = CStr(CDbl(tsa(2).Trim(New Char() {"$"})) * 100)
-            ParseCCProductLine.VendorPrice = CStr(CDbl(tsa(2).Trim(New Char() {"$"})) * 100)
+        ParseCCProductLine.OrderCode = tsa(TFProductIOFormatCC.ORDERCODE)
+        ParseCCProductLine.ShortDescription = tsa(TFProductIOFormatCC.SDESCRIPTION)
+        If IsNumeric(tsa(TFProductIOFormatCC.VENDORPRICE).Trim(New Char() {"$"})) Then
+            ParseCCProductLine.SalePrice = CStr(CDbl(tsa(TFProductIOFormatCC.VENDORPRICE).Trim(New Char() {"$"})) * 100)
+            ParseCCProductLine.VendorPrice = CStr(CDbl(tsa(TFProductIOFormatCC.VENDORPRICE).Trim(New Char() {"$"})) * 100)
         Else
             ParseCCProductLine.SalePrice = "0.00"
             ParseCCProductLine.VendorPrice = "0.00"
         End If
-        ParseCCProductLine.TaxRate = tsa(3)
+        ParseCCProductLine.TaxRate = tsa(TFProductIOFormatCC.TAX)
         ' Every product from this format is put in group code 9.
         ParseCCProductLine.GroupCode = 9
 
