@@ -55,7 +55,7 @@ Public Class TiburonIO
             CurrentInmate.Gender = SmartLine.Gender.Trim
             ' Level 5 is the level for an unknown or missing commissary code and matches
             ' CommissaryCode.None. The Select below always sets the final level.
-            CurrentInmate.PrivilegeLevel = 5
+            CurrentInmate.PrivilegeLevel = CommissaryCode.None
             CurrentInmate.Location1 = SmartLine.Loc1.Trim
             CurrentInmate.Location2 = SmartLine.Loc2.Trim
             CurrentInmate.Location3 = SmartLine.Loc3.Trim
@@ -64,30 +64,30 @@ Public Class TiburonIO
             ' changes.
             CurrentInmate.HeldForAgency = SmartLine.CommissaryCode
 
-            ' These levels mirror the CommissaryCode enum values. Change both together.
+            ' Each code sets the level of the CommissaryCode member of the same name.
             Select Case SmartLine.CommissaryCode.Trim.ToUpper
                 Case "CPA"
-                    CurrentInmate.PrivilegeLevel = 1
+                    CurrentInmate.PrivilegeLevel = CommissaryCode.CPA
                 Case "CPAD"
-                    CurrentInmate.PrivilegeLevel = 2
+                    CurrentInmate.PrivilegeLevel = CommissaryCode.CPAD
                 Case "CPB"
-                    CurrentInmate.PrivilegeLevel = 3
+                    CurrentInmate.PrivilegeLevel = CommissaryCode.CPB
                 Case "TALSALIA"
-                    CurrentInmate.PrivilegeLevel = 4
+                    CurrentInmate.PrivilegeLevel = CommissaryCode.TALSALIA
                 Case "CPD"
-                    CurrentInmate.PrivilegeLevel = 6
+                    CurrentInmate.PrivilegeLevel = CommissaryCode.CPD
                 Case "CPF"
-                    CurrentInmate.PrivilegeLevel = 7
+                    CurrentInmate.PrivilegeLevel = CommissaryCode.CPF
                 Case "CPG"
-                    CurrentInmate.PrivilegeLevel = 8
+                    CurrentInmate.PrivilegeLevel = CommissaryCode.CPG
                 Case "CPJ"
-                    CurrentInmate.PrivilegeLevel = 9
+                    CurrentInmate.PrivilegeLevel = CommissaryCode.CPJ
                 Case "CPJD"
-                    CurrentInmate.PrivilegeLevel = 10
+                    CurrentInmate.PrivilegeLevel = CommissaryCode.CPJD
                 Case "CPFD"
-                    CurrentInmate.PrivilegeLevel = 11
+                    CurrentInmate.PrivilegeLevel = CommissaryCode.CPFD
                 Case Else
-                    CurrentInmate.PrivilegeLevel = 5
+                    CurrentInmate.PrivilegeLevel = CommissaryCode.None
             End Select
 
             'Set the inmate birthday and use as a PIN for enabled facilities.
