@@ -86,8 +86,8 @@ Partial Public Class Transaction
         If newTransactionID > 0 Then
             ' The collection file is written only when the transfer produced a transaction ID
             ' above 0, both the new-debts-only and export options are on, and the export format
-            ' setting is 3. Otherwise the debt is still transferred but nothing is exported.
-            If Globals.GlobalSettings.UserOptions.PayMyJailerOnlyNewDebts("") AndAlso Globals.GlobalSettings.UserOptions.DebtTransferExportEnabled("") AndAlso Globals.GlobalSettings.UserOptions.DebtExportFormat("") = 3 Then
+            ' setting is PMJ. Otherwise the debt is still transferred but nothing is exported.
+            If Globals.GlobalSettings.UserOptions.PayMyJailerOnlyNewDebts("") AndAlso Globals.GlobalSettings.UserOptions.DebtTransferExportEnabled("") AndAlso Globals.GlobalSettings.UserOptions.DebtExportFormat("") = modMisc.DebtExportFormat.PMJ Then
                 Dim pmjExport As New PayMyJailerExport
                 ' The name is "PMJ_", then month, day, four-digit year, hour, minutes, seconds and
                 ' milliseconds, then ".csv". "HH" is a 24-hour hour.
