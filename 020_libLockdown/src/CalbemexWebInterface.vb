@@ -220,8 +220,7 @@ Public Class CalbemexWebInterface
                         Status = AccountStatus.Suspended
                 End Select
             Else
-                ' 103 is AccountNotFound.
-                If Response.StatusCode = 103 Then
+                If Response.StatusCode = StatusCodes.AccountNotFound Then
                     If UsePin Then
                         ' A lookup by PIN and name that finds nothing is retried once by account
                         ' number alone. If that also returns 103, the result is True with Status
@@ -256,7 +255,7 @@ Public Class CalbemexWebInterface
                 Dim Balance As Double
                 ' GetInfo reports a missing account (103) as success with Status NotFound, so an
                 ' absent account still reaches the create branch below.
-                If (GetInfo(Inmate, Balance, Status, LookupResponse) OrElse (LookupResponse IsNot Nothing AndAlso LookupResponse.StatusCode = 103)) Then
+                If (GetInfo(Inmate, Balance, Status, LookupResponse) OrElse (LookupResponse IsNot Nothing AndAlso LookupResponse.StatusCode = StatusCodes.AccountNotFound)) Then
                     If Not Inmate.IsActive Then
                         Select Case Status
                             Case AccountStatus.Inactive
