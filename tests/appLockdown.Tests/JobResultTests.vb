@@ -224,7 +224,7 @@ Public Class JobResultTests
     <Fact>
     Public Sub ExportPINsSynchronizesTheResidentsWithTheCTIMock()
         OpenSite.OpenEntity("PIN" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 0)
-        Dim Folder As String = Path.Combine(Path.GetTempPath(), "h46log-" & Guid.NewGuid.ToString("N"))
+        Dim Folder As String = Path.Combine(Path.GetTempPath(), "lockdown-log-" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(Folder)
         ' The CTI phone interface with the program's vendor mocks; the event log kept in files.
         With Globals.GlobalSettings.UserOptions

@@ -54,7 +54,7 @@ Public Class KioskEntryTests
             .LockdownAutoUpdatingEnabled = False
         End With
 
-        Dim Folder As String = Path.Combine(Path.GetTempPath(), "h46kiosk-" & Guid.NewGuid.ToString("N"))
+        Dim Folder As String = Path.Combine(Path.GetTempPath(), "lockdown-kiosk-" & Guid.NewGuid.ToString("N"))
         Dim Bin As String = Path.Combine(Folder, "bin")
         Directory.CreateDirectory(Bin)
         Dim Here As String = AppDomain.CurrentDomain.BaseDirectory
