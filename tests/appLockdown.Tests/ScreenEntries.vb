@@ -38,16 +38,23 @@ Public Class ScreenEntries
 
     ''' <summary>
     ''' Posts the dialog check to the window thread every 150 ms while started, so that it runs in
-    ''' whichever message loop (a dialog's or a message box's) is current.
+    ''' whichever message loop (a dialog's or a message box's) is current. A check is posted only
+    ''' once the one before it has started, so what a check posts (a dialog's save) runs before the
+    ''' next check, also when the window thread was busy.
     ''' </summary>
     Private Class WatchTimer
         Public Check As Action
         Public Window As Control
         Private _Timer As Threading.Timer
+        Private _Posted As Integer
         Public Running As Boolean
         Public Sub Start()
             Running = True
-            _Timer = New Threading.Timer(Sub(o) If Window.IsHandleCreated AndAlso Not Window.IsDisposed Then Window.BeginInvoke(Check), Nothing, 150, 150)
+            _Timer = New Threading.Timer(Sub(o) If Window.IsHandleCreated AndAlso Not Window.IsDisposed AndAlso Threading.Interlocked.CompareExchange(_Posted, 1, 0) = 0 Then Window.BeginInvoke(New Action(AddressOf RunCheck)), Nothing, 150, 150)
+        End Sub
+        Private Sub RunCheck()
+            _Posted = 0
+            Check()
         End Sub
         Public Sub [Stop]()
             Running = False
