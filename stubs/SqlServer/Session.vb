@@ -16,6 +16,8 @@ Public Class Session
     Private ReadOnly _TextVars As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
     Private ReadOnly _SavePoints As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
     Private _TranCount As Integer
+    ' Whether the open transaction has run queries alone so far (see Run).
+    Private _TranOnlyRead As Boolean
     Private _TranId As Long
     Private _TextColumns As Dictionary(Of String, Boolean)
     ' Cursors: the query each was declared for, and the rows an open one has left to fetch.
@@ -138,6 +140,7 @@ Public Class Session
 
     Private Sub Raw(sql As String)
         If Trace Then Console.Error.WriteLine("[" & _Database & "] " & sql)
+        _TranOnlyRead = False
         Using c As SqliteCommand = _Cn.CreateCommand()
             c.CommandText = sql
             Try
@@ -231,6 +234,7 @@ Public Class Session
     Public Sub BeginTransaction()
         If _TranCount = 0 Then
             Raw("BEGIN")
+            _TranOnlyRead = True
             _TranId += 1
             _SavePoints.Clear()
         End If
@@ -819,6 +823,7 @@ Public Class Session
     Private Function MakeCommand(sql As String, tr As TSqlTranslator) As SqliteCommand
         If Trace Then Console.Error.WriteLine("[" & _Database & "] " & sql)
         If sql.Contains("sys_databases") Then RefreshDatabases()
+        If Not sql.TrimStart().StartsWith("SELECT", StringComparison.OrdinalIgnoreCase) Then _TranOnlyRead = False
         Dim c As SqliteCommand = _Cn.CreateCommand()
         c.CommandText = sql
         If tr IsNot Nothing Then
@@ -840,8 +845,18 @@ Public Class Session
         Return c
     End Function
 
-    ''' <summary>Runs one translated statement; a statement that returns columns gives a result set.</summary>
+    ''' <summary>
+    ''' Runs one translated statement; a statement that returns columns gives a result set. SQL
+    ''' Server's reads (READ COMMITTED) hold no lock, so a transaction's first write waits for
+    ''' another transaction's writes to end. SQLite refuses to turn a transaction's read lock into a
+    ''' write lock while another transaction writes, so a transaction that has only read so far
+    ''' starts again before it writes, and its write then waits its turn.
+    ''' </summary>
     Private Function Run(sql As String, tr As TSqlTranslator, wantRows As Boolean) As StatementResult
+        If _TranCount > 0 AndAlso _TranOnlyRead AndAlso _SavePoints.Count = 0 AndAlso Not sql.TrimStart().StartsWith("SELECT", StringComparison.OrdinalIgnoreCase) Then
+            Raw("ROLLBACK")
+            Raw("BEGIN")
+        End If
         Dim result As New StatementResult()
         Using c As SqliteCommand = MakeCommand(sql, tr)
             Try
