@@ -376,6 +376,9 @@ Public Class ResidentAreaTests
             Dim Screen As ucResidentJobEdit = Assert.IsType(Of ucResidentJobEdit)(Window.TopScreen())
             Dim Find As ucAccountFind = MainWindowTests.Find(Of ucAccountFind)(Screen, "UcAccountFind1")
             Window.OnDialog = ReportScreenTests.Record(Seen)
+            ' The find box reloads its list 150 ms after the screen opens: a find made before
+            ' that loses its selection with the old list.
+            Pump(Window, 300)
             Find.Text = Worker.ResidentIDString
             Window.Watch(Sub() Find.FindResident(Worker.ResidentIDString, True, True))
             Pump(Window, 300)
