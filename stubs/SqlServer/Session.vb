@@ -820,10 +820,15 @@ Public Class Session
 
     Private Shared ReadOnly Trace As Boolean = Environment.GetEnvironmentVariable("SQLSERVER_TRACE") = "1"
 
+    ''' <summary>Whether the statement only reads (a SELECT), for the transaction's read-only state.</summary>
+    Private Shared Function IsQuery(sql As String) As Boolean
+        Return sql.TrimStart().StartsWith("SELECT", StringComparison.OrdinalIgnoreCase)
+    End Function
+
     Private Function MakeCommand(sql As String, tr As TSqlTranslator) As SqliteCommand
         If Trace Then Console.Error.WriteLine("[" & _Database & "] " & sql)
         If sql.Contains("sys_databases") Then RefreshDatabases()
-        If Not sql.TrimStart().StartsWith("SELECT", StringComparison.OrdinalIgnoreCase) Then _TranOnlyRead = False
+        If Not IsQuery(sql) Then _TranOnlyRead = False
         Dim c As SqliteCommand = _Cn.CreateCommand()
         c.CommandText = sql
         If tr IsNot Nothing Then
@@ -853,7 +858,7 @@ Public Class Session
     ''' starts again before it writes, and its write then waits its turn.
     ''' </summary>
     Private Function Run(sql As String, tr As TSqlTranslator, wantRows As Boolean) As StatementResult
-        If _TranCount > 0 AndAlso _TranOnlyRead AndAlso _SavePoints.Count = 0 AndAlso Not sql.TrimStart().StartsWith("SELECT", StringComparison.OrdinalIgnoreCase) Then
+        If _TranCount > 0 AndAlso _TranOnlyRead AndAlso _SavePoints.Count = 0 AndAlso Not IsQuery(sql) Then
             Raw("ROLLBACK")
             Raw("BEGIN")
         End If
