@@ -39,11 +39,13 @@ Public Class JobAssignmentScreenTests
             Assert.Empty(Listed())
 
             ' Each resident found by its ID in the find box is listed; Save assigns both. The box
-            ' reloads its list 150 ms after the screen opens, so the first find waits for that.
+            ' reloads its list 150 ms after the screen opens and after it hands a resident on, so
+            ' each find waits for that first.
             Dim Box As ucAccountFind = MainWindowTests.Find(Of ucAccountFind)(Screen, "UcAccountFind1")
             For Each Resident As FinancialEntity In Residents
                 Window.Watch(Sub()
-                                 If Resident Is Residents(0) Then Threading.Thread.Sleep(300) : Application.DoEvents()
+                                 Threading.Thread.Sleep(300)
+                                 Application.DoEvents()
                                  Box.FindResident(Resident.ResidentIDString, True, True)
                                  Dim Until As Date = Now.AddMilliseconds(300)
                                  While Now < Until
