@@ -67,8 +67,8 @@ Partial Friend NotInheritable Class MySettings
     <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
-     Global.System.Configuration.DefaultSettingValueAttribute("Data Source=devlaptop.example\PRIDELOR;Initial Catalog=PelnoLioDB12020;User ID=sa;Passw"& _ 
-            "ord=Redacted")>  _
+     Global.System.Configuration.DefaultSettingValueAttribute("Data Source=devlaptop.example\PRIDELOR;Initial Catalog=PelnoLioDB12020;Integrated Secu"& _ 
+            "rity=True")>  _
     Public ReadOnly Property PelnoLioDB12020ConnectionString() As String
         Get
             Return CType(Me("PelnoLioDB12020ConnectionString"),String)
@@ -124,7 +124,7 @@ Partial Friend NotInheritable Class MySettings
      Global.System.Configuration.DefaultSettingValueAttribute("<?xml version=""1.0"" encoding=""utf-16""?>"&Global.Microsoft.VisualBasic.ChrW(10)&"<SerializableConnectionStrin"& _ 
             "g xmlns:xsi=""http://www.w3.org/2001/XMLSchema-instance"" xmlns:xsd=""http://www.w3"& _ 
             ".org/2001/XMLSchema"">"&Global.Microsoft.VisualBasic.ChrW(10)&"  <ConnectionString>Data Source=devlaptop.example\PRIDELOR;Initial Catal"& _ 
-            "og=PelnoLioDB12022;User ID=sa;Password=Redacted;/ConnectionString>"&Global.Microsoft.VisualBasic.ChrW(10)&"  <ProviderName>System.Data.SqlClie"& _ 
+            "og=PelnoLioDB12022;Integrated Security=True;/ConnectionString>"&Global.Microsoft.VisualBasic.ChrW(10)&"  <ProviderName>System.Data.SqlClie"& _ 
             "nt</ProviderName>"&Global.Microsoft.VisualBasic.ChrW(10)&"</SerializableConnectionString>")>  _
     Public ReadOnly Property PelnoLioDB12022ConnectionString1() As String
         Get
@@ -155,8 +155,8 @@ Partial Friend NotInheritable Class MySettings
     <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
-     Global.System.Configuration.DefaultSettingValueAttribute("Data Source=pc2.example\PRIDELOR;Initial Catalog=PelnoLioDB18;User ID=sa;Password=RE"& _ 
-            "DACTED")>  _
+     Global.System.Configuration.DefaultSettingValueAttribute("Data Source=pc2.example\PRIDELOR;Initial Catalog=PelnoLioDB18;Integrated Security"& _ 
+            "=True")>  _
     Public ReadOnly Property PelnoLioDB18ConnectionString() As String
         Get
             Return CType(Me("PelnoLioDB18ConnectionString"),String)
@@ -177,7 +177,7 @@ Partial Friend NotInheritable Class MySettings
     <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
-     Global.System.Configuration.DefaultSettingValueAttribute("Data Source=pc3.example\PRIDELOR;Initial Catalog=PelnoLioDB15169;User ID=sa")>  _
+     Global.System.Configuration.DefaultSettingValueAttribute("Data Source=pc3.example\PRIDELOR;Initial Catalog=PelnoLioDB15169;Integrated Security=True")>  _
     Public ReadOnly Property PelnoLioDB15169ConnectionString() As String
         Get
             Return CType(Me("PelnoLioDB15169ConnectionString"),String)
@@ -187,8 +187,8 @@ Partial Friend NotInheritable Class MySettings
     <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
-     Global.System.Configuration.DefaultSettingValueAttribute("Data Source=pc4.example\SQLEXPRESS;Initial Catalog=PelnoLioDB74;User ID=sa;Password="& _ 
-            "REDACTED")>  _
+     Global.System.Configuration.DefaultSettingValueAttribute("Data Source=pc4.example\SQLEXPRESS;Initial Catalog=PelnoLioDB74;Integrated Security"& _ 
+            "=True")>  _
     Public ReadOnly Property PelnoLioDB74ConnectionString() As String
         Get
             Return CType(Me("PelnoLioDB74ConnectionString"),String)
@@ -198,7 +198,7 @@ Partial Friend NotInheritable Class MySettings
     <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
-     Global.System.Configuration.DefaultSettingValueAttribute("Data Source=pc3.example\PRIDELOR;Initial Catalog=PelnoLioDB17241;User ID=sa")>  _
+     Global.System.Configuration.DefaultSettingValueAttribute("Data Source=pc3.example\PRIDELOR;Initial Catalog=PelnoLioDB17241;Integrated Security=True")>  _
     Public ReadOnly Property PelnoLioDB17241ConnectionString() As String
         Get
             Return CType(Me("PelnoLioDB17241ConnectionString"),String)

@@ -223,7 +223,7 @@ Namespace dsPhoneTimeRefundRetriesTableAdapters
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0")>  _
         Private Sub InitConnection()
             Me._connection = New Global.System.Data.SqlClient.SqlConnection()
-            Me._connection.ConnectionString = "Data Source=sqlhost.example\SQLINSTANCE;Initial Catalog=SiteDB12;User ID=sa"
+            Me._connection.ConnectionString = "Data Source=sqlhost.example\SQLINSTANCE;Initial Catalog=SiteDB12;Integrated Security=True"
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
