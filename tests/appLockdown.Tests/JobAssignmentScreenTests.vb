@@ -44,14 +44,9 @@ Public Class JobAssignmentScreenTests
             Dim Box As ucAccountFind = MainWindowTests.Find(Of ucAccountFind)(Screen, "UcAccountFind1")
             For Each Resident As FinancialEntity In Residents
                 Window.Watch(Sub()
-                                 Threading.Thread.Sleep(300)
-                                 Application.DoEvents()
+                                 ResidentAreaTests.Pause(300)
                                  Box.FindResident(Resident.ResidentIDString, True, True)
-                                 Dim Until As Date = Now.AddMilliseconds(300)
-                                 While Now < Until
-                                     Application.DoEvents()
-                                     Threading.Thread.Sleep(10)
-                                 End While
+                                 ResidentAreaTests.Pause(300)
                              End Sub)
             Next
             Dim IDs As Integer() = Residents.Select(Function(r) CInt(r.EntityID)).OrderBy(Function(id) id).ToArray

@@ -299,7 +299,7 @@ Public Class ResidentAreaTests
     End Sub
 
     ''' <summary>Lets the window's timers run for the time given.</summary>
-    Private Shared Sub Pause(ByVal Milliseconds As Integer)
+    Friend Shared Sub Pause(ByVal Milliseconds As Integer)
         Dim Until As Date = Now.AddMilliseconds(Milliseconds)
         While Now < Until
             Application.DoEvents()
