@@ -507,6 +507,12 @@ Public Class Acceptors
             End If
         Catch ex As Exception
             _Log.AddEntry(libBookingKiosk.BookingLog.LogSource.AcceptorLog, "Exception: " & ex.ToString)
+            ' An acceptor that answered the probe but failed to start gives its port back and is
+            ' probed again on the next detection tick.
+            If _FoundBillAcceptor Then
+                _BillAcceptorPort.Close()
+                _FoundBillAcceptor = False
+            End If
         End Try
 
     End Sub

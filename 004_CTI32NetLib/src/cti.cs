@@ -339,6 +339,9 @@ namespace CTI32NetLib
         // Dictionary that stores the custom declared GCHandle objects used
         // by faxes and trapping play digit events.
         private static System.Collections.Hashtable GCHandles=new System.Collections.Hashtable(); 
+        // The new call and hang-up delegates handed to native code, one of each per device, kept
+        // here so the collector cannot reclaim them while the board may still call them.
+        private static System.Collections.Hashtable CallBacks=new System.Collections.Hashtable();
         #region Constructor/Destructor
 		public cti(System.ComponentModel.IContainer container)
 		{
@@ -1997,6 +2000,7 @@ namespace CTI32NetLib
         {
             // Returns the native status as given. Any nonzero value throws only when
             // throwExceptions is set.
+            lock(CallBacks) { CallBacks["call" + dev] = newcall; }
             int rc = CTISetCallBack(dev , newcall);
             if((rc != 0) && (throwExceptions == true))
             {
@@ -2014,6 +2018,7 @@ namespace CTI32NetLib
 
         public static int SetHangupCallBack(int dev, HangUp hangup)
         {
+            lock(CallBacks) { CallBacks["hangup" + dev] = hangup; }
             int rc = CTISetHangupCallBack(dev , hangup);
             if((rc != 0) && (throwExceptions == true))
             {

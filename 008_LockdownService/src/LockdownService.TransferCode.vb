@@ -134,6 +134,7 @@ Partial Public Class LockdownService
             FileTransfers.DBFind(True, libLockdown.FileTransferList.DBFindEnum.Top100PendingTransferring, 0)
             If FileTransfers.Count > 0 Then
                 For Each ft As libLockdown.FileTransfer In FileTransfers
+                    NextTransfer = Nothing
                     ' A Transferring transfer claimed by this station within the last 5 minutes is
                     ' left alone. Pending transfers are taken. Another station's Transferring
                     ' transfer can be taken after 5 minutes. Any Transferring transfer, this

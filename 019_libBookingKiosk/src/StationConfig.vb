@@ -85,7 +85,7 @@ Public Class StationConfig
                 If INIVer > 3 Then
                     _SQLServerInstanceName = sr.ReadLine
                     Dim strEncrypted As String = sr.ReadLine
-                    If strEncrypted.Trim.Length > 0 Then _SQLServerPassword = Encryption.Decrypt(strEncrypted, "")
+                    If strEncrypted.Trim.Length > 0 Then _SQLServerPassword = Encryption.Decrypt(strEncrypted, "<ENCRYPTION_KEY>")
                 End If
                 If INIVer > 4 Then
                     Try

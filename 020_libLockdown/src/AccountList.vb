@@ -965,7 +965,7 @@ Public Class AccountList
                     db.AddJoinParameter("Accounts.EntityID", "Entities.EntityID")
                     db.AddSelectParameter("Entities.IsActive", 0)
                     db.AddSelectParameter("DATEDIFF(day, Entities.DateClosed, '" & rundate & "') >= " & cutoffdays1, 0, SearchParameter.ParamTestEnum.Passthrough)
-                    If Globals.GlobalSettings.UserOptions.DebtLetter3Enabled AndAlso cutoffdays2 < cutoffdays1 Then db.AddSelectParameter("DATEDIFF(day, Entities.DateClosed, '" & rundate & "') < " & cutoffdays2, 0, SearchParameter.ParamTestEnum.Passthrough)
+                    If Globals.GlobalSettings.UserOptions.DebtLetter3Enabled AndAlso cutoffdays2 <> 0 Then db.AddSelectParameter("DATEDIFF(day, Entities.DateClosed, '" & rundate & "') < " & cutoffdays2, 0, SearchParameter.ParamTestEnum.Passthrough)
                     db.AddSelectParameter("Accounts.Balance", cutoffbalance, SearchParameter.ParamTestEnum.GreaterThan)
                     db.AddSelectParameter("Accounts.AccountNumber", Value2, SearchParameter.ParamTestEnum.Equal)
                     db.AddSelectParameter("Entities.EntityID", Value1, SearchParameter.ParamTestEnum.Equal)

@@ -335,7 +335,7 @@ Public Class StationConfig
                     Me._SQLServerInstanceName = sr.ReadLine
                     Dim strEncrypted = sr.ReadLine
                     If strEncrypted.Trim.Length > 0 Then
-                        Me._SQLServerPassword = Encryption.Decrypt(strEncrypted, "")
+                        Me._SQLServerPassword = Encryption.Decrypt(strEncrypted, "<ENCRYPTION_KEY>")
                     End If
                 End If
                 If CInt(INIVer) > 4 Then
@@ -352,7 +352,7 @@ Public Class StationConfig
                     Me._SharedFolderUser = sr.ReadLine
                     Dim strEncrypted = sr.ReadLine
                     If strEncrypted.Trim.Length > 0 Then
-                        Me._SharedFolderPassword = Encryption.Decrypt(strEncrypted, "")
+                        Me._SharedFolderPassword = Encryption.Decrypt(strEncrypted, "<SHARED_FOLDER_KEY>")
                     End If
                 End If
                 If CInt(INIVer) > 7 Then

@@ -39,7 +39,7 @@ Partial Public Class UserOptions
             Dim ReturnValue As String = _Registry.GetSettingDB("BRISANEXCanteenPassword", "", GlobalSettings.Database, True, False)
 
             If ReturnValue.Trim.Length > 0 Then
-                Return Encryption.Decrypt(ReturnValue, "")
+                Return Encryption.Decrypt(ReturnValue, "<ENCRYPTION-KEY>")
             Else
                 Return ""
             End If
@@ -74,7 +74,7 @@ Partial Public Class UserOptions
             Dim ReturnValue As String = _Registry.GetSettingDB("CytaToAPIKey", "", GlobalSettings.Database, True, False)
 
             If ReturnValue.Trim.Length > 0 Then
-                Return Encryption.Decrypt(ReturnValue, "")
+                Return Encryption.Decrypt(ReturnValue, "<ENCRYPTION-KEY>")
             Else
                 Return ""
             End If
@@ -437,7 +437,7 @@ Partial Public Class UserOptions
             Dim ReturnValue As String = _Registry.GetSettingDB("ICSPhoneTimeFTPPassword", "", GlobalSettings.Database, True, False)
 
             If ReturnValue.Trim.Length > 0 Then
-                Return Encryption.Decrypt(ReturnValue, "")
+                Return Encryption.Decrypt(ReturnValue, "<ENCRYPTION-KEY>")
             Else
                 Return ""
             End If

@@ -38,7 +38,7 @@ Partial Public Class UserOptions
             If ControlName.Length > 0 Then Me.ControlHash.Add(ControlName, "DSIPassword")
             Dim Pass As String = Me._Registry.GetSettingDB("DSIPassword", "", GlobalSettings.Database, True, False)
             If Pass.Trim.Length > 0 Then
-                Return Encryption.Decrypt(Pass, "")
+                Return Encryption.Decrypt(Pass, "YOUR_PASSWORD_KEY")
             Else
                 Return ""
             End If
@@ -94,7 +94,7 @@ Partial Public Class UserOptions
             If ControlName.Length > 0 Then Me.ControlHash.Add(ControlName, "VisionairRMSPassword")
             Dim Pass As String = Me._Registry.GetSettingDB("VisionairRMSPassword", "", GlobalSettings.Database, True, False)
             If Pass.Trim.Length > 0 Then
-                Return Encryption.Decrypt(Pass, "")
+                Return Encryption.Decrypt(Pass, "YOUR_PASSWORD_KEY")
             Else
                 Return ""
             End If
@@ -248,7 +248,7 @@ Partial Public Class UserOptions
             If ControlName.Length > 0 Then Me.ControlHash.Add(ControlName, "CalrevelWebUploadPassword")
             Dim Pass As String = Me._Registry.GetSettingDB("CalrevelWebUploadPassword", "", GlobalSettings.Database, True, False)
             If Pass.Trim.Length > 0 Then
-                Return Encryption.Decrypt(Pass, "")
+                Return Encryption.Decrypt(Pass, "YOUR_UPLOAD_KEY")
             Else
                 Return ""
             End If

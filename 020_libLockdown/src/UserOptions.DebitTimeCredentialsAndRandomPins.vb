@@ -84,7 +84,7 @@ Partial Public Class UserOptions
             Dim encryptedPassword As String
             encryptedPassword = _Registry.GetSettingDB("SpillmanWS46Password", "", Globals.GlobalSettings.Database, True)
             If encryptedPassword.Trim.Length > 0 Then
-                Return Encryption.Decrypt(encryptedPassword, "")
+                Return Encryption.Decrypt(encryptedPassword, "ENCRYPTION_KEY_PLACEHOLDER")
             Else
                 Return ""
             End If

@@ -189,7 +189,7 @@ Partial Public Class UserOptions
             End If
             Dim Encrypted As String = _Registry.GetSettingDB("TelmateOrderInterfacePassword", "", GlobalSettings.Database, True, False)
             If (Encrypted.Trim.Length > 0) Then
-                Return Encryption.Decrypt(Encrypted, "")
+                Return Encryption.Decrypt(Encrypted, "ENCRYPTION_KEY_PLACEHOLDER")
             Else
                 Return ""
             End If
@@ -250,7 +250,7 @@ Partial Public Class UserOptions
             End If
             Dim Encrypted As String = _Registry.GetSettingDB("TelmateKioskInterfacePassword", "", GlobalSettings.Database, True, False)
             If (Encrypted.Trim.Length > 0) Then
-                Return Encryption.Decrypt(Encrypted, "")
+                Return Encryption.Decrypt(Encrypted, "ENCRYPTION_KEY_PLACEHOLDER")
             Else
                 Return ""
             End If

@@ -167,7 +167,7 @@ Partial Public Class UserOptions
             'return empty string if empty
             If tmpVal.Trim.Length > 0 Then
                 'decryptit
-                Return Encryption.Decrypt(tmpVal, "")
+                Return Encryption.Decrypt(tmpVal, "naclftw!!")
             Else
                 Return ""
             End If
@@ -254,7 +254,7 @@ Partial Public Class UserOptions
             'return empty string if empty
             If tmpVal.Trim.Length > 0 Then
                 'decryptit
-                Return Encryption.Decrypt(tmpVal, "")
+                Return Encryption.Decrypt(tmpVal, "naclftw!!")
             Else
                 Return ""
             End If
@@ -325,7 +325,7 @@ Partial Public Class UserOptions
             'return empty string if empty
             If tmpVal.Trim.Length > 0 Then
                 'decryptit
-                Return Encryption.Decrypt(tmpVal, "")
+                Return Encryption.Decrypt(tmpVal, "naclftw!!")
             Else
                 Return ""
             End If
@@ -422,7 +422,7 @@ Partial Public Class UserOptions
             'return empty string if empty
             If tmpVal.Trim.Length > 0 Then
                 'decryptit
-                Return Encryption.Decrypt(tmpVal, "")
+                Return Encryption.Decrypt(tmpVal, "naclftw!!")
             Else
                 Return ""
             End If
@@ -491,7 +491,7 @@ Partial Public Class UserOptions
             'return empty string if empty
             If tmpVal.Trim.Length > 0 Then
                 'decryptit
-                Return Encryption.Decrypt(tmpVal, "")
+                Return Encryption.Decrypt(tmpVal, "naclftw!!")
             Else
                 Return ""
             End If

@@ -39,7 +39,7 @@ Partial Public Class UserOptions
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, "BratevioDirectInterfacePassword")
             Dim tmpPass As String = _Registry.GetSettingDB("BratevioDirectInterfacePassword", "", GlobalSettings.Database, True, False)
             If tmpPass.Trim.Length > 0 Then
-                Return Encryption.Decrypt(tmpPass, "")
+                Return Encryption.Decrypt(tmpPass, "ENCRYPTION_KEY_PLACEHOLDER")
             Else
                 Return ""
             End If

@@ -751,7 +751,7 @@ Public Class SiteOptions
             Dim Password As String
             Password = GlobalSettings.SiteRegistry.GetSettingDB(RegKey.ImpersonPass, "", GlobalSettings.SiteDatabase)
             If Password.Trim.Length > 0 Then
-                Return Encryption.Decrypt(Password, "")
+                Return Encryption.Decrypt(Password, "<impersonation-encryption-key>")
             Else
                 Return ""
             End If
@@ -805,7 +805,7 @@ Public Class SiteOptions
             Dim Password As String
             Password = GlobalSettings.SiteRegistry.GetSettingDB(RegKey.ProxyPass, "", GlobalSettings.SiteDatabase)
             If Password.Trim.Length > 0 Then
-                Return Encryption.Decrypt(Password, "")
+                Return Encryption.Decrypt(Password, "<proxy-encryption-key>")
             Else
                 Return ""
             End If

@@ -147,4 +147,49 @@ Partial Public Class LockdownServiceTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A transfer another station has just claimed is left to it, and the files queued before and
+    ''' after it are tried in the same ten-second tick.
+    ''' </summary>
+    <Fact>
+    Public Sub FilesQueuedAroundAnotherStationsTransferAreTriedInOneTick()
+        _Fixture.LogIn()
+        Using Server As LockdownTransferService.LockdownTransferServer = TransferServer()
+            With Globals.GlobalSettings.UserOptions
+                .FileTransferEnabled = False
+                .EmailSiteCode = 4953
+                .LockdownTransferEndpoint = Server.Url
+                .LockdownTransferAccessToken = Token
+                .WebserviceFileTransferEnabled = True
+                .WarehouseCode = "WH53"
+            End With
+            Dim Transfers As New FileTransferList
+            Dim Mine = Function() As List(Of FileTransfer)
+                           Transfers.DBFind(True, FileTransferList.DBFindEnum.All, 0)
+                           Return Transfers.Cast(Of FileTransfer).Where(Function(t) t.FileName.Contains("Order53")).OrderBy(Function(t) t.FileName).ToList
+                       End Function
+            Try
+                For Each Name As String In {"AOrder53", "BOrder53", "COrder53"}
+                    File.WriteAllText(Path.Combine(_Fixture.SharedFolder, Name & ".txt"), Name)
+                    FileTransfer.SendFile(_Fixture.SharedFolder & "\" & Name & ".txt", "WH53", True, "4953")
+                Next
+                Dim Claimed As FileTransfer = Mine()(1)
+                Claimed.Type = FileTransfer.FileTransferType.Transferring
+                Claimed.StationName = "OTHERSTATION"
+                Transfers.DBUpdate()
+                ' The site is not registered, so the server refuses each try and the service counts it.
+                Globals.GlobalSettings.UserOptions.FileTransferEnabled = True
+                Assert.True(WaitFor(Function() Mine().First().Retries > 0))
+                Threading.Thread.Sleep(1000)
+                Assert.Equal({1, 0, 1}, Mine().Select(Function(t) t.Retries))
+            Finally
+                Globals.GlobalSettings.UserOptions.FileTransferEnabled = False
+                For Each t As FileTransfer In Mine()
+                    t.Type = FileTransfer.FileTransferType.Failed
+                Next
+                Transfers.DBUpdate()
+            End Try
+        End Using
+    End Sub
+
 End Class

@@ -139,17 +139,21 @@ Public Class OptionsScreensTests
                     Dim Box As CheckBox = Dialog.Controls.Find("chkDisplayTransTopMost", True).OfType(Of CheckBox).First()
                     Assert.Equal(Before, Box.Checked)
                     Box.Checked = Not Before
+                    ' A password option, kept encrypted, goes the same way.
+                    Dialog.Controls.Find("txtAutoDriveMappingPassword", True).First().Text = "Pr1nt-share"
                     Dialog.Controls.Find("cmdSave", True).OfType(Of Button).First().PerformClick()
                 End Sub))
             ' Read back as UserOptions reads it, and as the registry holds it in the database: saved
             ' site wide for all users, the name is assigned the Global priority, the one GetSettingDB
             ' reads, and its row stands at that priority with no scope ID.
             Assert.Equal(Not Before, Options.DisplayTransactionEntryTopMost)
+            Assert.Equal("Pr1nt-share", Options.AutomaticDriveMappingPassword)
             Assert.Equal(CInt(clDatabase.Registry.Priority.Global), CInt(Globals.GlobalSettings.Database.SQLScalar("SELECT Priority FROM RegPriorityAssignments WHERE Name = @Name", {New System.Data.SqlClient.SqlParameter("@Name", "DispTransEntTop")})))
             Assert.Equal((Not Before).ToString(), CStr(Globals.GlobalSettings.Database.SQLScalar("SELECT Value FROM Registry WHERE Name = @Name AND Priority = @Priority AND ID = @ID",
                 {New System.Data.SqlClient.SqlParameter("@Name", "DispTransEntTop"), New System.Data.SqlClient.SqlParameter("@Priority", CInt(clDatabase.Registry.Priority.Global)), New System.Data.SqlClient.SqlParameter("@ID", 0)})))
         Finally
             Options.DisplayTransactionEntryTopMost = Before
+            Options.AutomaticDriveMappingPassword = ""
             CloseMainWindow(MainForm)
         End Try
     End Sub
