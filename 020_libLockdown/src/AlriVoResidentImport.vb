@@ -186,9 +186,13 @@ Public Class AlriVoResidentImport
                 End If
             End If
 
-            ' This runs for new and existing residents alike on every processed line. "12.50"
-            ' bills 1250.
-            If _BalanceIsDebt Then lf.BillInternal(Nothing, _DebtFund, CLng(fromline.Balance * 100), "IMPORTED DEBT", Transaction.BillTypeEnum.SalesFees, 0, 0, DateNow, DateNow, "", 0, 0, 0, False, 0, False, False, Nothing, 0)
+            ' This runs for new and existing residents alike on every processed line. The debt to
+            ' DebtFund is brought up to the file balance: "12.50" against a current debt of 1000
+            ' bills 250, and nothing is billed when the debt already reaches the file value.
+            If _BalanceIsDebt Then
+                diff = i - lf.GetDebtAccount(_DebtFund).Balance
+                If diff > 0 Then lf.BillInternal(Nothing, _DebtFund, diff, "IMPORTED DEBT", Transaction.BillTypeEnum.SalesFees, 0, 0, DateNow, DateNow, "", 0, 0, 0, False, 0, False, False, Nothing, 0)
+            End If
 
             If _UseAddress Then
                 ' The entity has already been opened or updated above, so the contact is linked to

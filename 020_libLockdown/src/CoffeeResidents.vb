@@ -45,7 +45,7 @@ Public Class CoffeeResidents
             ' about 21,474,836.47 overflow.
             Balance = CInt(CDbl(Parsed.Balance) * 100)
             If _FinancialEntity.IsNew Then
-                Balance = 0 'NOTE: The Open Resident function (called here) will perform the balance for a new account.  
+                'NOTE: The Open Resident function (called here) will perform the balance for a new account.  
                 _FinancialEntity.OpenEntity(GlobalSettings.Database, Balance, Transaction.AddTypeEnum.Import, "IMPORTED BALANCE", False, Date.Now, Date.Now, "", 0, 0, False)
 
                 If Balance <= 0 Then

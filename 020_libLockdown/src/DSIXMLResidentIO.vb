@@ -117,11 +117,12 @@ Public Class DSIXMLResidentIO
             If Not Entity.IsNew AndAlso DOB = New DateTime(1800, 1, 1) Then DOB = Entity.Birthday
             ' Records are saved only when a compared field differs; unchanged residents are just
             ' recorded as found.
-            If Entity.CompareInformationFields(StateIDNumber, , FirstName, MiddleName, LastName, Suffix, , DOB, , , , , , , SSN, , LockdownFacilityName, , , Sex) = False Then
+            If Entity.CompareInformationFields(StateIDNumber, , FirstName, MiddleName, LastName, Suffix, , DOB, , , , , , , SSN, , LockdownFacilityName, , , Sex) Then
                 Entity.ResidentIDString = StateIDNumber
                 Entity.FirstName = FirstName
                 Entity.MiddleName = MiddleName
                 Entity.LastName = LastName
+                Entity.SurName = Suffix
                 Entity.Birthday = DOB
                 Entity.HeldForAgency = LockdownFacilityName
                 Entity.SocialSecurityID = SSN

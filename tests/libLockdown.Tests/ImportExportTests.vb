@@ -115,6 +115,84 @@ Public Class ImportExportTests
         Assert.Equal(1250L, CLng(Residents(0).GetPrimaryAccountBalance))
     End Sub
 
+    ''' <summary>
+    ''' With the balance taken as debt, the same resident's file imported again brings his debt to
+    ''' the fund to the file value instead of billing the whole balance once more.
+    ''' </summary>
+    <Fact>
+    Public Sub AlriVoDebtConversionRunAgainBringsTheDebtToTheFileBalance()
+        Dim Fund As FinancialEntity = New FinancialEntityList().NewEntity
+        Fund.EntityGroup = FinancialEntity.EntityGroupEnum.SiteFund
+        Fund.Name = "BOOKING DEBT"
+        Fund.LastName = "BOOKING DEBT"
+        Fund.OpenEntity(Globals.GlobalSettings.Database, 0, Transaction.AddTypeEnum.Cash, "")
+        Dim FileName As String = Path.Combine(_Folder, "alrivo-debt.txt")
+        For Each Balance As String In {"12.50", "20.00", "20.00"}
+            File.WriteAllLines(FileName, {
+                "ID;Last;First;Middle;Suffix;Race;Sex;Born;Booked;Block;Cell;Balance",
+                "AV200;STONE;ROY;;;W;M;19800101;20260105;B;12;" & Balance})
+            Dim Conversion As New AlriVoResidentImport With {.FileName = FileName, .BananceIsDebt = True, .DebtFund = Fund}
+            Conversion.Import()
+        Next
+
+        Dim Residents As New FinancialEntityList
+        Residents.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, "AV200")
+        Assert.Equal(2000L, Assert.Single(Residents).GetDebtAccount(Fund).Balance)
+    End Sub
+
+    <Fact>
+    Public Sub CoffeeConversionOpensANewResidentWithItsBalance()
+        Dim FileName As String = Path.Combine(_Folder, "coffee.txt")
+        File.WriteAllLines(FileName, {"Site;Type;GP;ID;Last;First;Balance;Debt;Total", "1;R;0;CF100;BEAN;COLE;12.34;0;12.34"})
+        Dim Conversion As New CoffeeResidents With {.FileName = FileName}
+        Conversion.Import()
+
+        Dim Residents As New FinancialEntityList
+        Residents.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, "CF100")
+        Dim Resident As FinancialEntity = Assert.Single(Residents)
+        Assert.True(Resident.IsActive)
+        Assert.Equal(1234L, CLng(Resident.GetPrimaryAccountBalance))
+    End Sub
+
+    <Fact>
+    Public Sub DSIXMLImportOpensABookingWithItsSuffix()
+        Dim FileName As String = Path.Combine(_Folder, "dsi.xml")
+        File.WriteAllLines(FileName, {"<Bookings><Booking>", "<OFFENDER_ID>DS100</OFFENDER_ID><FIRST_NAME>DAN</FIRST_NAME><LAST_NAME>DALE</LAST_NAME>",
+            "<SUFFIX_NAME>JR</SUFFIX_NAME><GENDER>M</GENDER>", "</Booking></Bookings>"})
+        Dim Import As New DSIXMLResidentIO With {.FileName = FileName}
+        Import.Import()
+
+        Dim Residents As New FinancialEntityList
+        Residents.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, "DS100")
+        Assert.Equal("JR", Assert.Single(Residents).SurName.Trim)
+    End Sub
+
+    ''' <summary>
+    ''' A template's IgnoreRecordActions section skips the lines its conditions match: the resident on
+    ''' work release is not opened, the other one is.
+    ''' </summary>
+    <Fact>
+    Public Sub ResidentTemplateSkipsTheRecordsItsIgnoreRecordActionsMatch()
+        Dim Source As String = Path.Combine(_Folder, "template-in")
+        Directory.CreateDirectory(Source)
+        File.WriteAllLines(Path.Combine(Source, "roster.csv"), {"GT100,GATES,A1", "GT200,GATES,WORKREL"})
+        Dim Field As Func(Of Integer, String, String) = Function(Index, Name) "<Field Index=""" & Index & """" & If(Index = 0, " IsIdentity=""true""", "") & "><Parser Type=""StringParser"" />" &
+            "<Actions><Action Type=""PropertyAction"" PropertyName=""" & Name & """ DataType=""FinancialEntity"" /></Actions></Field>"
+        Dim Template As String = "<ResidentImport><RecordSource Type=""FileRecordSource"" Path=""" & Source & """ FilePattern=""*.csv"" FileAge=""0"">" &
+            "<RecordSplitter Type=""DelimitedRecordSplitter"" Delimiter="","" /></RecordSource>" &
+            "<IgnoreRecordActions><Action Type=""IgnoreRecordAction""><Conditions>" &
+            "<Condition Type=""StringMatchCondition"" PropertyName=""Location1"" DataType=""FinancialEntity"" MatchValues=""WORKREL"" /></Conditions></Action></IgnoreRecordActions>" &
+            "<Fields>" & Field(0, "ResidentIDString") & Field(1, "LastName") & Field(2, "Location1") & "</Fields></ResidentImport>"
+        Dim Import As GenericImport.ResidentImport = New GenericImport.ResidentTemplateImporter().Parse(New MemoryStream(Text.Encoding.UTF8.GetBytes(Template)))
+        Assert.True(String.IsNullOrEmpty(Import.Import()))
+
+        Dim Residents As New FinancialEntityList
+        Residents.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, "GT100")
+        Assert.Single(Residents)
+        Residents.DBFind(True, FinancialEntityList.DBFindEnum.ResidentIDString, "GT200")
+        Assert.Empty(Residents)
+    End Sub
+
     <Fact>
     Public Sub CaldenexACHFileClearsTheCardReleaseItNames()
         Dim Residents As New FinancialEntityList

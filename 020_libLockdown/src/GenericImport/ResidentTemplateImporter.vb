@@ -80,6 +80,8 @@ Public Class ResidentTemplateImporter
         node = TemplateDoc.SelectSingleNode("ResidentImport").SelectSingleNode("IgnoreRecordActions")
         If node IsNot Nothing Then
             ParseActions(node, ImportField.Empty, New PropertyActionList, IgnoreRecordActions, True)
+            ' ResidentImport looks for IgnoreRecordAction entries among its record actions.
+            ResultingRecordActions.AddRange(IgnoreRecordActions)
         End If
 
         node = TemplateDoc.SelectSingleNode("ResidentImport").SelectSingleNode("RecordActions")
