@@ -57,7 +57,7 @@ Public Class ForfeitureList
                 D.AddSelectParameter("ForfeitureDate", EndDate, clDatabase.SearchParameter.ParamTestEnum.LessThanOrEqual)
                 D.DBSelectQuery(ClearRecords, _ds, Adapter)
             Case DBFindEnum.ByForfeitureID
-                D.AddSelectParameter("ForfeitureID", Value1, clDatabase.SearchParameter.ParamTestEnum.LessThanOrEqual)
+                D.AddSelectParameter("ForfeitureID", Value1, clDatabase.SearchParameter.ParamTestEnum.Equal)
                 D.DBSelectQuery(ClearRecords, _ds, Adapter)
         End Select
     End Function

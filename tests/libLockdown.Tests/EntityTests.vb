@@ -13,6 +13,8 @@ Public Class EntityTests
         Dim db As New clDatabase.Database(clDatabase.DataProviderType.SQLSERVER, Fixture.ConnectionString("PelnoLioDB1"))
         db.TableAdapters.Add("Tags", New clDatabase.dsTagsTableAdapters.TagsTableAdapter)
         db.TableAdapters.Tags = DirectCast(db.TableAdapters.Item1("Tags"), clDatabase.dsTagsTableAdapters.TagsTableAdapter)
+        db.TableAdapters.Add("Forfeitures", New clDatabase.dsForfeituresTableAdapters.ForfeituresTableAdapter)
+        db.TableAdapters.Forfeitures = DirectCast(db.TableAdapters.Item1("Forfeitures"), clDatabase.dsForfeituresTableAdapters.ForfeituresTableAdapter)
         db.JoinConnection()
         Globals.GlobalSettings.Database = db
     End Sub
@@ -41,6 +43,27 @@ Public Class EntityTests
 
         Tags.DBFind(TagList.DBFindEnum.All)
         Assert.DoesNotContain(Tags.Cast(Of Tag), Function(t) t.CheckMemo = "Quarterly")
+    End Sub
+
+    <Fact>
+    Public Sub AForfeitureFoundByIDIsThatOneAlone()
+        Dim db As clDatabase.Database = Globals.GlobalSettings.Database
+        Dim Forfeitures As New ForfeitureList
+        db.JoinTransaction()
+        Try
+            Dim First As New Forfeiture
+            First.ForfeitureDate = #1/2/2020#
+            First.DBNew()
+            Dim Second As New Forfeiture
+            Second.ForfeitureDate = #1/3/2020#
+            Second.DBNew()
+
+            Forfeitures.DBFind(True, ForfeitureList.DBFindEnum.ByForfeitureID, Second.ForfeitureID)
+            Assert.Equal(1, Forfeitures.Count)
+            Assert.Contains(Forfeitures, Function(f) f.ForfeitureID = Second.ForfeitureID)
+        Finally
+            db.RollbackTransaction()
+        End Try
     End Sub
 
     <Fact>
