@@ -99,8 +99,8 @@ Partial Public Class FinancialEntity
             If Not GlobalSettings.UserOptions.DebitDemoMode Then
                 If GlobalSettings.UserOptions.DebitCardBarcodeScanner Then
                    ' Direct-deposit disbursements set a PIN and load, while other releases
-                   ' activate and load. Either call may fill LoadError, which is checked in
-                   ' Finally.
+                   ' activate and load. Either call may fill LoadError, which then rolls back
+                   ' the bill before the commit.
                    If ReleaseType = ResidentReleaseType.DirectDepositDebitDisburse Then
                         DebitCardsTokenized.SetPINAndLoad(TransID, Me, CardNumber, Amount, LoadError)
                     Else
@@ -112,6 +112,7 @@ Partial Public Class FinancialEntity
                                                 SiteAddress, Amount, LoadError)
                         End If
                     End If
+                    If LoadError.Length > 0 Then Throw New DebitCardLoadException
                 Else
                     ' Cardholder details for the non-tokenized path. Without a contact, a saved
                     ' site contact's business address is used, otherwise the address passed in.

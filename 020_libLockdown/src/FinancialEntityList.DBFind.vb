@@ -219,7 +219,7 @@ Partial Public Class FinancialEntityList
                 strName2 = strName2.Trim & "%"
                 myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("LastName", strName2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", strName2, SearchParameter.ParamTestEnum.LikeString, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
@@ -245,7 +245,7 @@ Partial Public Class FinancialEntityList
                 strName2 = strName2.Trim & "%"
                 myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("LastName", strName2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("LastName", strName2, SearchParameter.ParamTestEnum.LikeString, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
@@ -291,7 +291,7 @@ Partial Public Class FinancialEntityList
                 strlastSoundExTrim &= "%"
                 myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("SoundexLastName", strlastSoundExTrim, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("SoundexLastName", strlastSoundExTrim, SearchParameter.ParamTestEnum.LikeString, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
@@ -320,7 +320,7 @@ Partial Public Class FinancialEntityList
                 strlastSoundExTrim &= "%"
                 myDB.AddSelectParameter("EntityGroup", FinancialEntity.EntityGroupEnum.Resident, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("SoundexLastName", strlastSoundExTrim, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("SoundexLastName", strlastSoundExTrim, SearchParameter.ParamTestEnum.LikeString, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
@@ -790,7 +790,7 @@ Partial Public Class FinancialEntityList
                 strName2 = strName2.Trim & "%"
                 myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("Name", strName2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("Name", strName2, SearchParameter.ParamTestEnum.LikeString, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
@@ -817,7 +817,7 @@ Partial Public Class FinancialEntityList
                 strName2 = strName2.Trim & "%"
                 myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("Name", strName2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("Name", strName2, SearchParameter.ParamTestEnum.LikeString, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 
@@ -863,7 +863,7 @@ Partial Public Class FinancialEntityList
                 strSoundExTrim &= "%"
                 myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("SoundexName", strSoundExTrim, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("SoundexName", strSoundExTrim, SearchParameter.ParamTestEnum.LikeString, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("MergeEntityID", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
@@ -892,7 +892,7 @@ Partial Public Class FinancialEntityList
                 strSoundExTrim &= "%"
                 myDB.AddSelectParameter("EntityGroup", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("EntitySubGroup", FinancialEntity.ResidentSubGroups.NotHoused.ToString("D"), SearchParameter.ParamTestEnum.NotEqual, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
-                myDB.AddSelectParameter("SoundexName", strSoundExTrim, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
+                myDB.AddSelectParameter("SoundexName", strSoundExTrim, SearchParameter.ParamTestEnum.LikeString, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.AddSelectParameter("IsActive", 0, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, Nothing)
                 myDB.DBSelectQuery(ClearRecords, _ds, myAdapter) 'get this table defined
 

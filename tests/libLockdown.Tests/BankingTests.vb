@@ -87,4 +87,16 @@ Public Class BankingTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub AnInactiveOnlyLastNameLikeSearchFindsAClosedResidentByTheStartOfTheName()
+        Dim Name As String = "INL" & Guid.NewGuid.ToString("N").Substring(0, 6)
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity(Name, FinancialEntity.EntityGroupEnum.Resident, 0)
+        Resident.IsActive = False
+        Resident.DBUpdate()
+
+        Dim Found As New FinancialEntityList
+        Found.DBFind(True, FinancialEntityList.DBFindEnum.LastNameInactiveOnlyLike, Name.Substring(0, 8))
+        Assert.Equal(Resident.EntityID, Assert.Single(Found.Cast(Of FinancialEntity)).EntityID)
+    End Sub
+
 End Class
