@@ -185,6 +185,7 @@ Public Class HandheldTransactionList
                 End If
             Next
 
+            allPreorders.DBUpdate()
             db.CommitTransaction()
 
         Catch e As Exception
@@ -234,12 +235,16 @@ Public Class HandheldTransactionList
 
     ''' <summary>
     ''' The exact-type test rejects subclasses. Rows from NewHandheldTransaction are already in this
-    ''' table, and ADO.NET throws when a row is added to a table it already belongs to.
+    ''' table; a row of another table is copied in.
     ''' </summary>
     Public Overrides Sub Add(ByVal value As HandheldTransaction)
 
         If value.GetType Is GetType(HandheldTransaction) Then
-            _table.AddHandheldTransactionsRow(value.DataRow)
+            If value.DataRow.RowState = DataRowState.Detached Then
+                _table.AddHandheldTransactionsRow(value.DataRow)
+            ElseIf value.DataRow.Table IsNot _table Then
+                _table.ImportRow(value.DataRow)
+            End If
         Else
             Throw New Exception("Bad data type")
         End If

@@ -236,9 +236,14 @@ Public Class IVRCallList
     End Property
 
     Public Overrides Sub Add(ByVal value As IVRCall)
-        ' The exact type check rejects subclasses of IVRCall.
+        ' The exact type check rejects subclasses of IVRCall. A row of another table is copied in;
+        ' a row of this list's table is already in it.
         If value.GetType Is GetType(IVRCall) Then
-            _table.AddIVRCallsRow(value.DataRow)
+            If value.DataRow.RowState = DataRowState.Detached Then
+                _table.AddIVRCallsRow(value.DataRow)
+            ElseIf value.DataRow.Table IsNot _table Then
+                _table.ImportRow(value.DataRow)
+            End If
         Else
             Throw New Exception("Bad data type")
         End If

@@ -181,6 +181,7 @@ Public Class InventoryAdjustmentInterface
                 Database.JoinTransaction()
                 ' Process all inventory adjustments
                 AdjustType = Transaction.InventoryAdjustType.InventoryCount
+                AllKitProducts.DBFind(KitProductsList.DBFindEnum.All, Nothing)
                 For Each Adjustment As InventoryAdjustLine In _Adjustments
                     SubItem = Nothing
                     SubItemProduct = Nothing

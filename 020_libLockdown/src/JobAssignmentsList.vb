@@ -508,8 +508,10 @@ Public Class JobAssignmentsList
             If Not paygrade Is Nothing AndAlso paygrade.IsAutoPromote Then
                 Do While ts.Days >= paygrade.DaysUntilPromotion And paygrade.IsAutoPromote
                     ts = DateNow().Subtract(asgmt.DateAssigned.AddDays(paygrade.DaysUntilPromotion))
+                    paygrade = asgmt.PromotionPaygrade()
                     If paygrade Is Nothing Then Exit Do
 
+                    asgmt.JobPayGradeID = paygrade.PayGradeID
                     asgmt.DateAssigned = DateNow()
                     asgmt.DBUpdate(Nothing)
                 Loop

@@ -59,11 +59,9 @@ Public Class KioskProductMenu
     End Sub
 
     Public Overrides Sub GenerateMenuFor(resident As FinancialEntity, Optional checkForRestrictions As Boolean = False)
-        ' The oracle is built on the first call only. Later calls keep the first resident's
-        ' oracle, price list and site, and ignore the resident argument.
-        If _restrictionOracle Is Nothing Then
-            _restrictionOracle = New ResidentRestrictionOracle(resident)
-        End If
+        ' The oracle is built for the resident of each call, so a menu generated again for
+        ' another resident takes that resident's price list, site and restrictions.
+        _restrictionOracle = New ResidentRestrictionOracle(resident)
 
         _menuUsesRestrictions = checkForRestrictions
 
@@ -112,7 +110,9 @@ Public Class KioskProductMenu
             For Each product In products
                 Dim productPrice As ProductPrice = product.GetPriceUsing(priceList)
 
-                If productPrice.IsActive Then
+                ' A product without a price on the list (none set, or taken off by the resident's
+                ' restrictions) is left off the menu.
+                If productPrice IsNot Nothing AndAlso productPrice.IsActive Then
                     ' Every kept product gets the tax rate of the resident's customer site in
                     ' place of its own. The site is looked up again for each product.
                     product.TaxRate = Globals.GlobalSettings.CustomerSites.Find(_restrictionOracle.CustomerSite.EntityID).

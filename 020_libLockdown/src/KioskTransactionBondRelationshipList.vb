@@ -118,9 +118,14 @@ Public Class KioskTransactionBondRelationshipList
         '*** Verify that value is a generic
         Dim i As New KioskTransactionBondRelationship
         ' Exact type match, so a subclass is rejected. The probe instance builds its row in its
-        ' own new dataset and is used only for its type.
+        ' own new dataset and is used only for its type. A row of another table is copied in; a
+        ' row of this list's table is already in it.
         If value.GetType Is i.GetType Then
-            _table.AddKioskTransactionBondRelationshipsRow(value.DataRow)
+            If value.DataRow.RowState = DataRowState.Detached Then
+                _table.AddKioskTransactionBondRelationshipsRow(value.DataRow)
+            ElseIf value.DataRow.Table IsNot _table Then
+                _table.ImportRow(value.DataRow)
+            End If
         Else
             Throw New ArgumentException("Bad data type")
         End If

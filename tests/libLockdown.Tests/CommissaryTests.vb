@@ -276,4 +276,110 @@ Public Class CommissaryTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Lists whose items are built with a row already in a table (the item's own dataset or the
+    ''' list's) take them: a row of another table is copied in, one of the list's own stays once.
+    ''' </summary>
+    <Fact>
+    Public Sub AListTakesAnItemWhoseRowIsAlreadyInATable()
+        Dim Calls As New IVRCallList
+        Calls.Add(New IVRCall)
+        Calls.Add(Calls.NewIVRCall)
+        Assert.Equal(2, Calls.Count)
+        Dim Bonds As New KioskTransactionBondRelationshipList
+        Bonds.Add(New KioskTransactionBondRelationship)
+        Bonds.Add(Bonds.NewAutoOffsitBackup)
+        Assert.Equal(2, Bonds.Count)
+        Dim Lines As New HandheldTransactionList
+        Lines.Add(New HandheldTransaction)
+        Assert.Equal(1, Lines.Count)
+    End Sub
+
+    <Fact>
+    Public Sub AHandheldLineSoldButNotPaidForBecomesASavedPreorder()
+        Dim Chips As Product = NewProduct("CHIPS", 0)
+        Globals.GlobalSettings.LoadSiteProducts()
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("HHL" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 0)
+        Dim Lines As New HandheldTransactionList
+        Dim Line As HandheldTransaction = Lines.NewHandheldTransaction
+        Line.EntityID = Resident.EntityID
+        Line.ProductID = Chips.ProductID
+        Line.QtySold = 2
+        Line.QtyPaidFor = 1
+        Lines.CreatePreorders()
+
+        Dim Saved As New PreorderList
+        Saved.DBFind(True, PreorderList.DBFindEnum.EntityUnposted, Resident.EntityID)
+        Assert.Equal(Chips.ProductID, Saved.Cast(Of Preorder).Single.ProductID)
+    End Sub
+
+    <Fact>
+    Public Sub AnInventoryAdjustmentOfAKitAdjustsItsPartByThePiecesOfTheKit()
+        Dim Soup As Product = NewProduct("SOUP", 0)
+        Dim SoupCase As Product = NewProduct("SOUP CASE", 0)
+        SoupCase.IsKit = True
+        SoupCase.DBUpdate()
+        Dim Part As New KitProducts With {.KitProductID = SoupCase.ProductID, .PartProductID = Soup.ProductID, .Qty = 12}
+        Part.DBNew()
+        Globals.GlobalSettings.LoadSiteProducts()
+        Dim Inventory As FinancialEntity = Globals.GlobalSettings.InventoryLocations.Cast(Of FinancialEntity).First(Function(i) i.IsActive)
+
+        Dim Adjustment As New InventoryAdjustmentInterface
+        Adjustment.ImportFromString(Inventory.EntityID & "||" & vbCrLf & SoupCase.OrderCode & "|3")
+        ' 3 cases of 12 cans.
+        Assert.Equal(36, Soup.GetQtyOnHand(Soup.LoadAccounts(Inventory.EntityID), Inventory, Now.AddMinutes(1)))
+    End Sub
+
+    <Fact>
+    Public Sub AnAssignmentPastItsGradesPromotionPeriodIsPromotedToTheNextGrade()
+        Dim Job As ResidentWorkerJob = New ResidentWorkerJobList().NewResidentWorkerJob
+        Job.Name = "KITCHEN" & Guid.NewGuid.ToString("N").Substring(0, 6)
+        Job.IsActive = True
+        Job.FacilityID = Globals.GlobalSettings.CurrentFacility.FacilityID
+        Job.DBNew()
+        Dim Grades As New JobPayGradesList
+        For Each g In {(Name:="HELPER", Level:=1, Auto:=True), (Name:="COOK", Level:=2, Auto:=False)}
+            Dim Grade As JobPayGrade = Grades.NewJobPayGrades
+            Grade.JobID = Job.ResidentWorkerJobID
+            Grade.Name = g.Name
+            Grade.GradeLevel = g.Level
+            Grade.IsAutoPromote = g.Auto
+            Grade.DaysUntilPromotion = 30
+            Grade.IsActive = True
+            Grade.DBNew()
+        Next
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("JOB" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 0)
+        Dim Assignment As JobAssignment = Resident.CreateJobAssignment(Job, Grades.Item(0), Job.FacilityID)
+        Assignment.DateAssigned = Today.AddDays(-40)
+        Assignment.DBNew()
+
+        Dim Assignments As New JobAssignmentsList
+        Assignments.DBFind(True, JobAssignmentsList.DBFindEnum.AllActiveByJobID, Job.ResidentWorkerJobID, 0)
+        Assignments.AutoPromoteJobs()
+        Assignments.DBFind(True, JobAssignmentsList.DBFindEnum.AllActiveByJobID, Job.ResidentWorkerJobID, 0)
+        Assert.Equal(Grades.Item(1).PayGradeID, Assignments.Cast(Of JobAssignment).Single.JobPayGradeID)
+    End Sub
+
+    Private Shared Function MenuCodes(ByVal Menu As ProductMenu) As List(Of String)
+        Return Menu.CastToDataSet.Tables("Products").Rows.Cast(Of DataRow).Select(Function(r) CStr(r("ProductCode"))).ToList
+    End Function
+
+    <Fact>
+    Public Sub AKioskMenuGeneratedAgainForAnotherResidentFollowsThatResident()
+        Globals.GlobalSettings.LoadSiteProducts()
+        Dim Gum As Product = NewProduct("GUM", Globals.GlobalSettings.SiteProductGroups.Cast(Of ProductGroup).First.GroupID)
+        Globals.GlobalSettings.LoadCustomerSites()
+        Dim Onsite As FinancialEntity = Globals.GlobalSettings.CustomerSites.Find(CLng(Globals.GlobalSettings.UserOptions.OnsiteCustomerID("")))
+        NewPrice(Onsite.GetPricelist, Gum, 100, 0)
+        Globals.GlobalSettings.LoadSiteProducts()
+        Dim Limited As FinancialEntity = NewLimitedResident(New RestrictionLimit With {.LimitType = RestrictionLimit.RestrictionLimitType.SingleProduct, .ProductID = Gum.ProductID, .QtySingle = 0})
+        Dim Free As FinancialEntity = OpenSite.OpenEntity("KSK" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 0)
+
+        Dim Menu As ProductMenu = ProductMenuFactory.Create.KioskMenu()
+        Menu.GenerateMenuFor(Free)
+        Assert.Contains(CStr(Gum.OrderCode), MenuCodes(Menu))
+        Menu.GenerateMenuFor(Limited)
+        Assert.DoesNotContain(CStr(Gum.OrderCode), MenuCodes(Menu))
+    End Sub
+
 End Class
