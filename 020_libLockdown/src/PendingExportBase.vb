@@ -34,17 +34,18 @@ Public MustInherit Class PendingExportBase
 
     Protected Overridable Sub AfterExport()
 
-        ' Both rows are updated before the upload runs.
+        ' The upload runs before both rows are updated, so a failed upload leaves the export
+        ' pending to be tried again.
+        If FileUpload = true Then
+            FileTransfer.SendFile(FileName, LoftsCode, GlobalSettings.UserOptions.WebserviceFileTransferEnabled,
+                                  GlobalSettings.UserOptions.EmailSiteCode())
+        End If
+
         _PendingExportDetail.Success = true
         _PendingExportDetail.Response = "File Exported to " & FileName
         _PendingExport.IsExported = True
         _PendingExport.DBUpdate()
         _PendingExportDetail.DBUpdate()
-
-        If FileUpload = true Then
-            FileTransfer.SendFile(FileName, LoftsCode, GlobalSettings.UserOptions.WebserviceFileTransferEnabled,
-                                  GlobalSettings.UserOptions.EmailSiteCode())
-        End If
     End Sub
 
     Protected Overridable Sub BeforeSaveExport()

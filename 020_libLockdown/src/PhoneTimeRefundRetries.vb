@@ -50,7 +50,7 @@ Public Class PhoneTimeRefundRetries
         _row = ds.PhoneTimeRefundRetries.NewPhoneTimeRefundRetriesRow
         _Baserow = _row
 
-        _row.PhoneTimeRefundRetriesID = Nothing
+        ' PhoneTimeRefundRetriesID keeps the table's negative auto-increment value.
         ' Both entity IDs start at 0, which Validate rejects, so callers must set them before
         ' saving.
         _row.PrimaryEntityID = 0

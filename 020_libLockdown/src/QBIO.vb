@@ -68,11 +68,11 @@ Public Class QBIO
                     _FinancialEntity = _FinancialEntityList.NewEntity
                 End If
                 With _FinancialEntity
-                    ' The vendor name must contain a comma. Text before the first comma becomes
-                    ' the last name and the rest becomes the first name, so "Doe,John" gives Doe
-                    ' and John.
-                    .LastName = _Resident("Name").InnerText.Substring(0, _Resident("Name").InnerText.IndexOf(","))
-                    .FirstName = _Resident("Name").InnerText.Substring(_Resident("Name").InnerText.IndexOf(",") + 1, _Resident("Name").InnerText.Length - (_Resident("Name").InnerText.IndexOf(",") + 1))
+                    ' Text before the first comma becomes the last name and the rest becomes the
+                    ' first name, so "Doe,John" gives Doe and John. Without a comma the whole name
+                    ' becomes the last name.
+                    .LastName = _Resident("Name").InnerText.Split(","c)(0)
+                    .FirstName = If(_Resident("Name").InnerText.IndexOf(",") < 0, "", _Resident("Name").InnerText.Substring(_Resident("Name").InnerText.IndexOf(",") + 1, _Resident("Name").InnerText.Length - (_Resident("Name").InnerText.IndexOf(",") + 1)))
                     .ResidentIDString = _Resident("AccountNumber").InnerText
                     .EntityGroup = FinancialEntity.EntityGroupEnum.Resident
                     .Location1 = "WorkRel" & .LastName.Substring(0, 1)

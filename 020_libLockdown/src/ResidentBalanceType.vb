@@ -201,7 +201,7 @@ Public Class ResidentBalanceTypeList
 
     Public Overrides Sub Add(value As ResidentBalanceType)
         If value.GetType Is GetType(ResidentBalanceType) Then
-            _table.AddResidentBalanceTypesRow(DirectCast(value.DataRow, clDatabase.dsResidentBalanceTypes.ResidentBalanceTypesRow))
+            If value.DataRow.Table IsNot _table Then _table.ImportRow(value.DataRow)
         Else
             Throw New Exception("Bad data type")
         End If

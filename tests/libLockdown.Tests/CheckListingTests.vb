@@ -62,4 +62,22 @@ Public Class CheckListingTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub TwoNewRefundRetriesOfOneListGetKeysOfTheirOwn()
+        Dim Retries As New PhoneTimeRefundRetriesList
+        Dim First As PhoneTimeRefundRetries = Retries.NewPhoneTimeRefundRetries
+        Dim Second As PhoneTimeRefundRetries = Retries.NewPhoneTimeRefundRetries
+        Assert.Equal(2, Retries.Count)
+        Assert.NotEqual(First.PhoneTimeRefundRetriesID, Second.PhoneTimeRefundRetriesID)
+    End Sub
+
+    <Fact>
+    Public Sub ABalanceTypeBuiltOnItsOwnIsAddedToTheList()
+        Dim Types As New ResidentBalanceTypeList
+        Dim Savings As New ResidentBalanceType
+        Savings.Name = "Savings"
+        Types.Add(Savings)
+        Assert.Equal("Savings", Types(0).Name)
+    End Sub
+
 End Class

@@ -57,4 +57,25 @@ Public Class FileUploadTests
         Assert.Equal({CObj(False), "Site is closed", 42, WebServices.TransferReturn.GenericError}, Results.Single)
     End Sub
 
+    <Fact>
+    Public Sub AQueuedExportWhoseUploadFailsStaysPendingForTheNextRun()
+        Using Fixture As New SiteDatabaseFixture
+            OpenSite.Open(Fixture)
+            Dim FileName As String = Path.Combine(Path.GetTempPath(), "ach-" & Guid.NewGuid().ToString("N") & ".txt")
+            ' No site code to send the file for, so queuing the upload fails.
+            Dim Ach As New PEAchExport With {.FileName = FileName, .FileUpload = True, .LoftsCode = ""}
+            Ach.SaveExport()
+            Try
+                Dim Pending As New PendingExportList
+                Pending.DBFind(PendingExportList.DBFindEnum.NotExported, Nothing)
+                Assert.False(Pending.Item(0).DoExport(Nothing))
+
+                Pending.DBFind(True, PendingExportList.DBFindEnum.NotExported, Nothing)
+                Assert.Equal(1, Pending.Count)
+            Finally
+                File.Delete(FileName)
+            End Try
+        End Using
+    End Sub
+
 End Class
