@@ -142,7 +142,7 @@ Public Class PhoneTimeRefundRetriesList
     Public Overrides Sub Add(ByVal value As PhoneTimeRefundRetries)
         ' The exact type is required, so a subclass instance is rejected.
         If value.GetType Is GetType(PhoneTimeRefundRetries) Then
-            _table.AddPhoneTimeRefundRetriesRow(value.DataRow)
+            If value.DataRow.Table IsNot _table Then _table.ImportRow(value.DataRow)
         Else
             Throw New Exception("Bad data type")
         End If

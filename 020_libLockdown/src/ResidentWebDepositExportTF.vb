@@ -24,6 +24,8 @@ Public Class ResidentWebDepositExportTF
         FE = New FinancialEntityList
 
         Dim TL As New TransactionList
+        ' Every open bill (uncleared and unvoided) of any user.
+        TL.DBFind(True, TransactionList.DBFindEnum.ActiveBillsByUser, 0)
 
         Dim T As Transaction
 
@@ -54,7 +56,7 @@ Public Class ResidentWebDepositExportTF
 
                 ' The filter limits the list to this resident's rows. Without it, each resident
                 ' would be given the sum of every row in the list.
-                TL.ActivateFilter("EntityID = " & f.EntityID, "", DataViewRowState.CurrentRows)
+                TL.ActivateFilter("PrimaryEntityID = " & f.EntityID, "", DataViewRowState.CurrentRows)
 
                 Dim Balance As Int64 = 0
 

@@ -105,7 +105,6 @@ Public Class RestrictionAssignmentList
             _iCurrentRow = 0
             Select Case Type
                 Case DBFindEnum.ByID
-                    Call .AddSelectParameter("RemovedOn", New Date(1900, 1, 1), ParamTestEnum.Equal)
                     Call .DBSelectQuery(ClearRecords, _ds, cmd, "RestrictionAssignmentID", Value)
 
                 Case DBFindEnum.AllActive

@@ -36,13 +36,13 @@ Public Class RestrictionOverride
     End Sub
 
     ''' <summary>
-    ''' The new row is added to the given dataset straight away, with all three IDs set to zero.
+    ''' The new row is added to the given dataset straight away, with both restriction IDs set to
+    ''' zero; RestrictionOverrideID keeps the table's negative auto-increment value.
     ''' </summary>
     Public Sub NewData(ByRef ds As clDatabase.dsRestrictionOverrides)
         _row = ds.RestrictionOverrides.NewRestrictionOverridesRow
         _Baserow = _row
 
-        _row.RestrictionOverrideID = 0
         _row.OverrideRestrictionID = 0
         _row.OverriddenRestrictionID = 0
 
@@ -55,7 +55,7 @@ Public Class RestrictionOverride
             Return _row.RestrictionOverrideID
         End Get
         Set(ByVal value As Integer)
-            ' Zero is accepted, since a new record starts with that value.
+            ' Zero is accepted; a negative value is refused.
             If value >= 0 Then
                 _row.RestrictionOverrideID = value
             Else

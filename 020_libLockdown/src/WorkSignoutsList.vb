@@ -30,7 +30,7 @@ Public Class WorkSignoutsList
         Dim database As clDatabase.Database = GlobalSettings.Database
 
         If Paid = True Then
-            database.AddSelectParameter("BillTransactionID", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThanOrEqual)
+            database.AddSelectParameter("BillTransactionID", 0, clDatabase.SearchParameter.ParamTestEnum.GreaterThan)
         Else
             ' Unpaid means no transaction has been linked yet.
             database.AddSelectParameter("BillTransactionID", 0, clDatabase.SearchParameter.ParamTestEnum.Equal)

@@ -80,4 +80,23 @@ Public Class CheckListingTests
         Assert.Equal("Savings", Types(0).Name)
     End Sub
 
+    <Fact>
+    Public Sub TwoNewRestrictionOverridesOfOneListGetKeysOfTheirOwn()
+        Dim Links As New RestrictionOverrideList
+        Dim First As RestrictionOverride = Links.NewRestrictionOverride
+        Dim Second As RestrictionOverride = Links.NewRestrictionOverride
+        Assert.NotEqual(First.RestrictionOverrideID, Second.RestrictionOverrideID)
+        Links.Remove(First)
+        Assert.Equal(Second.RestrictionOverrideID, Assert.Single(Links).RestrictionOverrideID)
+    End Sub
+
+    <Fact>
+    Public Sub ARefundRetryBuiltOnItsOwnIsAddedToTheList()
+        Dim Retries As New PhoneTimeRefundRetriesList
+        Dim Retry As New PhoneTimeRefundRetries
+        Retry.Amount = 250
+        Retries.Add(Retry)
+        Assert.Equal(250, Retries(0).Amount)
+    End Sub
+
 End Class

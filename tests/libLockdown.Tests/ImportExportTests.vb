@@ -813,4 +813,68 @@ Public Class ImportExportTests
         Assert.Equal("FB101", Assert.Single(Residents).ResidentIDString.Trim)
     End Sub
 
+    ''' <summary>
+    ''' The residents file for web deposits: a resident's line ends with what he still owes on
+    ''' his open bills.
+    ''' </summary>
+    <Fact>
+    Public Sub WebDepositExportEndsTheLineOfAResidentWithWhatHeOwes()
+        Dim Entities As New FinancialEntityList
+        Dim Fund As FinancialEntity = Entities.NewEntity
+        Fund.EntityGroup = FinancialEntity.EntityGroupEnum.SiteFund
+        Fund.Name = "WEB DEBT"
+        Fund.LastName = "WEB DEBT"
+        Fund.OpenEntity(Globals.GlobalSettings.Database, 0, Transaction.AddTypeEnum.Cash, "")
+        Dim Resident As FinancialEntity = Entities.NewEntity
+        Resident.EntityGroup = FinancialEntity.EntityGroupEnum.Resident
+        Resident.ResidentIDString = "WD100"
+        Resident.LastName = "WEBB"
+        Resident.OpenEntity(Globals.GlobalSettings.Database, 0, Transaction.AddTypeEnum.Cash, "")
+        Resident.BillInternal(Nothing, Fund, 700, "Debt")
+
+        Dim Export As New ResidentWebDepositExportTF
+        Export.Export()
+
+        Dim Lines() As String = File.ReadAllLines(Path.Combine(Globals.GlobalSettings.StationConfig.SharedFolder, "residents.txt"))
+        Assert.EndsWith(";" & MoneyFormat(700), Lines.Single(Function(l) l.StartsWith("WD100;")))
+    End Sub
+
+    <Fact>
+    Public Sub ARemovedRestrictionAssignmentIsFoundByItsID()
+        Dim Assignment As RestrictionAssignment = New RestrictionAssignmentList().NewRestrictionAssignment
+        Assignment.RestrictionID = 1
+        Assignment.EntityID = 1
+        Assignment.DBNew()
+        Assignment.RemoveAssignment()
+        Assignment.DBUpdate()
+
+        Dim Found As New RestrictionAssignmentList
+        Found.DBFind(RestrictionAssignmentList.DBFindEnum.ByID, Assignment.RestrictionAssignmentID)
+        Assert.Equal(Assignment.RestrictionAssignmentID, Assert.Single(Found).RestrictionAssignmentID)
+    End Sub
+
+    <Fact>
+    Public Sub PaidWorkSignoutSearchLeavesOutTheUnpaidOnes()
+        Dim Resident As FinancialEntity = New FinancialEntityList().NewEntity
+        Resident.EntityGroup = FinancialEntity.EntityGroupEnum.Resident
+        Resident.ResidentIDString = "WS100"
+        Resident.LastName = "WORK"
+        Resident.OpenEntity(Globals.GlobalSettings.Database, 0, Transaction.AddTypeEnum.Cash, "")
+        Dim Signouts As New WorkSignoutsList
+        For Each Bill As Integer In {0, 77}
+            Dim Signout As WorkSignouts = Signouts.NewWorkSignouts
+            Signout.DateOut = New Date(2026, 2, 3, 8, 0, 0)
+            Signout.DateIn = New Date(2026, 2, 3, 16, 0, 0)
+            Signout.EntityID = CInt(Resident.EntityID)
+            Signout.EmployerEntityID = CInt(Resident.EntityID)
+            Signout.UserID = 1
+            Signout.BillTransactionID = Bill
+            Signout.DBNew()
+        Next
+
+        Dim Paid As New WorkSignoutsList
+        Paid.DBFind(True, WorkSignoutsList.DBFindEnum.dbfindByDateRange, 0, 0, New Date(2026, 2, 3), New Date(2026, 2, 3), True)
+        Assert.Equal(77, Assert.Single(Paid).BillTransactionID)
+    End Sub
+
 End Class
