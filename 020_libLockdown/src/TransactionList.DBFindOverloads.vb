@@ -52,7 +52,8 @@ Partial Public Class TransactionList
                 ' This limits results to the TransactionID span from the lowest ID written on or
                 ' after StartDate to the highest ID written on or before EndDate. Every ID in
                 ' between is kept, even if its own DateWritten falls outside the range.
-                .AddSelectParameter(" TransactionID >= (SELECT MIN(TransactionID) FROM Transactions where DateWritten >= '" & StartDate & "') AND TransactionID <= (SELECT MAX(TransactionID) FROM Transactions where DateWritten <= '" & EndDate & "') ", "", ParamTestEnum.Passthrough, OrderCriteriaEnum.None, False, 0)
+                .AddSelectParameter("TransactionID", .SQLScalar("SELECT MIN(TransactionID) FROM Transactions where DateWritten >= @StartDate", {New SqlClient.SqlParameter("@StartDate", StartDate)}), ParamTestEnum.GreaterThanOrEqual, OrderCriteriaEnum.None, False, 0)
+                .AddSelectParameter("TransactionID", .SQLScalar("SELECT MAX(TransactionID) FROM Transactions where DateWritten <= @EndDate", {New SqlClient.SqlParameter("@EndDate", EndDate)}), ParamTestEnum.LessThanOrEqual, OrderCriteriaEnum.None, False, 0)
                 ' Sorting ascending by TransactionID keeps the run of numbers in order.
                 .AddSelectParameter("TransactionID", 0, ParamTestEnum.GreaterThan, OrderCriteriaEnum.Ascending, False, 0)
             Else

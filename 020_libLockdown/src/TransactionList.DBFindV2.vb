@@ -237,7 +237,7 @@ Partial Public Class TransactionList
                     .AddSelectParameter("PrimaryEntityID", Value1)
                     .AddSelectParameter("IsPosted", 1)
                     .AddSelectParameter("IsVoided", 0)
-                    .AddSelectParameter("DatePosted", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Ascending)
+                    .AddSelectParameter("DatePosted", 0, ParamTestEnum.NoTest, OrderCriteriaEnum.Descending)
                     .DBSelectQuery(ClearRecords, _ds, Adapter, 1)
 
 

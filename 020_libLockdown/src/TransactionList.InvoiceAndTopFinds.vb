@@ -116,7 +116,7 @@ Partial Public Class TransactionList
                     'another field might be determined by a type, ie CustomerReference holds the "company/customer" who we are providing service for.
                     'By putting a person id in both sides of this Or link, we catch all transactions related to that person or finance account
 
-                    .AddSelectParameter("TransactionID", Value1, SearchParameter.ParamTestEnum.LessThan, SearchParameter.OrderCriteriaEnum.None)
+                    .AddSelectParameter("TransactionID", Value1, SearchParameter.ParamTestEnum.GreaterThan, SearchParameter.OrderCriteriaEnum.None)
                     .AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
                     .AddSelectParameter("PrimaryEntityID", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 1)
                     .AddSelectParameter("SecEntityID", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 1)
@@ -142,7 +142,7 @@ Partial Public Class TransactionList
                     sb.Append(")")
 
                     ' This uses less-than-or-equal, so the given transaction itself can be
-                    ' returned. The after-case above uses strict less-than and leaves it out.
+                    ' returned. The after-case above uses strict greater-than and leaves it out.
                     .AddSelectParameter("TransactionID", Value1, SearchParameter.ParamTestEnum.LessThanOrEqual, SearchParameter.OrderCriteriaEnum.None)
                     .AddSelectGroup(1, 0, SearchParameterGroup.LogicalOperationEnum.OrOperation)
                     .AddSelectParameter("PrimaryEntityID", Value2, SearchParameter.ParamTestEnum.Equal, SearchParameter.OrderCriteriaEnum.None, False, 1)

@@ -74,3 +74,68 @@ Public Class EntityTests
     End Sub
 
 End Class
+
+''' <summary>
+''' Transaction finds of an opened site: status changes after a transaction, the most recent of a
+''' customer's invoices, and the no-gap search under a day-first culture.
+''' </summary>
+Public Class TransactionFindTests
+    Implements IClassFixture(Of SiteDatabaseFixture)
+
+    Public Sub New(ByVal Fixture As SiteDatabaseFixture)
+        OpenSite.Open(Fixture)
+    End Sub
+
+    Private Function Post(ByVal EntityID As Long, ByVal Type As Transaction.TransactionType, ByVal Posted As Date, Optional ByVal InvoiceID As Long = 0) As Transaction
+        Dim Trans As Transaction = Globals.GlobalSettings.TransactionFactory.NewTransaction
+        Trans.PrimaryEntityID = EntityID
+        Trans.Type = Type
+        Trans.InvoiceID = InvoiceID
+        Trans.DateWritten = Posted
+        Trans.DatePosted = Posted
+        Trans.IsPosted = True
+        Trans.DBNew()
+        Return Trans
+    End Function
+
+    <Fact>
+    Public Sub TheStatusChangesAfterATransactionAreTheLaterOnes()
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("STA" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 0)
+        Dim Closed As Transaction = Post(Resident.EntityID, Transaction.TransactionType.CloseEntity, Now)
+        Dim Reopened As Transaction = Post(Resident.EntityID, Transaction.TransactionType.OpenEntity, Now)
+
+        Dim Found As New TransactionList
+        Found.DBFindTop(True, TransactionList.DBFindEnum.MostRecentStatusTransactionsAfterTransID, Closed.TransactionID, Resident.EntityID, 10, 0, True)
+        Assert.Equal({Reopened.TransactionID}, Found.Cast(Of Transaction).Select(Function(t) t.TransactionID))
+    End Sub
+
+    <Fact>
+    Public Sub TheMostRecentPostedInvoiceOfANumberIsTheNewest()
+        Dim Customer As FinancialEntity = OpenSite.OpenEntity("CUS" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Customer, 0)
+        Post(Customer.EntityID, Transaction.TransactionType.CustomerInvoice, Now.AddDays(-2), 770001)
+        Dim Newest As Transaction = Post(Customer.EntityID, Transaction.TransactionType.CustomerInvoice, Now.AddDays(-1), 770001)
+
+        Dim Found As New TransactionList
+        Found.DBFind(True, TransactionList.DBFindEnum.CustomerInvoiceMostRecentByInvoiceID, Customer.EntityID, 770001)
+        Assert.Equal({Newest.TransactionID}, Found.Cast(Of Transaction).Select(Function(t) t.TransactionID))
+    End Sub
+
+    <Fact>
+    Public Sub TheNoGapSearchFindsItsPeriodUnderADayFirstCulture()
+        Dim Resident As FinancialEntity = OpenSite.OpenEntity("NGS" & Guid.NewGuid.ToString("N").Substring(0, 6), FinancialEntity.EntityGroupEnum.Resident, 0)
+        Dim First As Transaction = Post(Resident.EntityID, Transaction.TransactionType.NewMedia, #2/13/2031#)
+        Dim Last As Transaction = Post(Resident.EntityID, Transaction.TransactionType.NewMedia, #2/14/2031#)
+
+        Dim Saved As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Dim Found As New TransactionList
+        Try
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+            Found.DBFind(True, TransactionList.DBFindEnum.AllTransactionsNoSkippedIDs, 0, 0, #2/12/2031#, #2/15/2031#)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Saved
+        End Try
+        Assert.Contains(Found.Cast(Of Transaction), Function(t) t.TransactionID = First.TransactionID)
+        Assert.Contains(Found.Cast(Of Transaction), Function(t) t.TransactionID = Last.TransactionID)
+    End Sub
+
+End Class
