@@ -63,11 +63,12 @@ Module xmlIO
         End Using
 
         Dim pin As Reflection.PropertyInfo
-        ' Every property that was non-null on the original and differs is copied back. So values
-        ' set before the import win over the file, including FileName, which the XML never
-        ' carries.
+        Dim bNew = Activator.CreateInstance(bOrig.GetType)
+        ' Every property that was set on the original (non-null and not the value a new object
+        ' starts with) and differs is copied back. So values set before the import win over the
+        ' file, including FileName, which the XML never carries.
         For Each pin In bOrig.GetType.GetProperties
-            If Not IsNothing(pin.GetValue(bOrig, Nothing)) Then
+            If Not IsNothing(pin.GetValue(bOrig, Nothing)) AndAlso Not Object.Equals(pin.GetValue(bOrig, Nothing), pin.GetValue(bNew, Nothing)) Then
                 If Not Object.Equals(pin.GetValue(bOrig, Nothing), importer.GetType().GetProperty(pin.Name).GetValue(importer, Nothing)) Then
                     importer.GetType().GetProperty(pin.Name).SetValue(importer, pin.GetValue(bOrig, Nothing), Nothing)
                 End If
