@@ -224,12 +224,12 @@ Partial Public Class UserOptions
             _Registry.SaveSettingDB("FinancialInterfacesBatchSize", value.ToString, Registry.Priority.Global, Globals.GlobalSettings.Database, True, "")
         End Set
     End Property
-    Public Property ARMMSFileFilter(Optional ByVal ControlName As String = "") As Boolean
+    Public Property ARMMSFileFilter(Optional ByVal ControlName As String = "") As String
         Get
             If ControlName.Length > 0 Then ControlHash.Add(ControlName, "ARMMSFileFilter")
             Return _Registry.GetSettingDB("ARMMSFileFilter", "SBSO_*.txt", Globals.GlobalSettings.Database, True, False)
         End Get
-        Set(value As Boolean)
+        Set(value As String)
             _Registry.SaveSettingDB("ARMMSFileFilter", value.ToString, Registry.Priority.Global, Globals.GlobalSettings.Database, True, "")
         End Set
     End Property
